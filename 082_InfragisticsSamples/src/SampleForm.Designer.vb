@@ -1,0 +1,229 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class SampleForm
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(SampleForm))
+        Dim Appearance4 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Me.PanelCenter = New Infragistics.Win.Misc.UltraPanel()
+        Me.ultraFormManager1 = New Infragistics.Win.UltraWinForm.UltraFormManager(Me.components)
+        Me._SampleForm_UltraFormManager_Dock_Area_Top = New Infragistics.Win.UltraWinForm.UltraFormDockArea()
+        Me._SampleForm_UltraFormManager_Dock_Area_Bottom = New Infragistics.Win.UltraWinForm.UltraFormDockArea()
+        Me._SampleForm_UltraFormManager_Dock_Area_Left = New Infragistics.Win.UltraWinForm.UltraFormDockArea()
+        Me._SampleForm_UltraFormManager_Dock_Area_Right = New Infragistics.Win.UltraWinForm.UltraFormDockArea()
+        Me.MainPanel = New Infragistics.Win.Misc.UltraPanel()
+        Me.SplitterRight = New Infragistics.Win.Misc.UltraSplitter()
+        Me.PanelRight = New Infragistics.Win.Misc.UltraPanel()
+        Me.btnReset = New Infragistics.Win.Misc.UltraButton()
+        Me.speedEditor = New Infragistics.Extension.PropertyNumericEditor()
+        Me.btnStartService = New Infragistics.Win.Misc.UltraButton()
+        Me.SplitterTop = New Infragistics.Win.Misc.UltraSplitter()
+        Me.PanelTop = New Infragistics.Win.Misc.UltraPanel()
+        Me.sampleInfo = New Infragistics.Extension.SampleInfoControl()
+        Me.PanelCenter.SuspendLayout()
+        CType(Me.ultraFormManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MainPanel.ClientArea.SuspendLayout()
+        Me.MainPanel.SuspendLayout()
+        Me.PanelRight.ClientArea.SuspendLayout()
+        Me.PanelRight.SuspendLayout()
+        Me.PanelTop.ClientArea.SuspendLayout()
+        Me.PanelTop.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'PanelCenter
+        '
+        Me.PanelCenter.BorderStyle = Infragistics.Win.UIElementBorderStyle.None
+        resources.ApplyResources(Me.PanelCenter, "PanelCenter")
+        Me.PanelCenter.Name = "PanelCenter"
+        '
+        'ultraFormManager1
+        '
+        Me.ultraFormManager1.Form = Me
+        Me.ultraFormManager1.FormStyleSettings.FormDisplayStyle = Infragistics.Win.UltraWinToolbars.FormDisplayStyle.ControlBoxOnly
+        Me.ultraFormManager1.UseOsThemes = Infragistics.Win.DefaultableBoolean.False
+        '
+        '_SampleForm_UltraFormManager_Dock_Area_Top
+        '
+        Me._SampleForm_UltraFormManager_Dock_Area_Top.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._SampleForm_UltraFormManager_Dock_Area_Top.BackColor = System.Drawing.SystemColors.Control
+        Me._SampleForm_UltraFormManager_Dock_Area_Top.DockedPosition = Infragistics.Win.UltraWinForm.DockedPosition.Top
+        Me._SampleForm_UltraFormManager_Dock_Area_Top.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._SampleForm_UltraFormManager_Dock_Area_Top.FormManager = Me.ultraFormManager1
+        resources.ApplyResources(Me._SampleForm_UltraFormManager_Dock_Area_Top, "_SampleForm_UltraFormManager_Dock_Area_Top")
+        Me._SampleForm_UltraFormManager_Dock_Area_Top.Name = "_SampleForm_UltraFormManager_Dock_Area_Top"
+        '
+        '_SampleForm_UltraFormManager_Dock_Area_Bottom
+        '
+        Me._SampleForm_UltraFormManager_Dock_Area_Bottom.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._SampleForm_UltraFormManager_Dock_Area_Bottom.BackColor = System.Drawing.SystemColors.Control
+        Me._SampleForm_UltraFormManager_Dock_Area_Bottom.DockedPosition = Infragistics.Win.UltraWinForm.DockedPosition.Bottom
+        Me._SampleForm_UltraFormManager_Dock_Area_Bottom.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._SampleForm_UltraFormManager_Dock_Area_Bottom.FormManager = Me.ultraFormManager1
+        Me._SampleForm_UltraFormManager_Dock_Area_Bottom.InitialResizeAreaExtent = 8
+        resources.ApplyResources(Me._SampleForm_UltraFormManager_Dock_Area_Bottom, "_SampleForm_UltraFormManager_Dock_Area_Bottom")
+        Me._SampleForm_UltraFormManager_Dock_Area_Bottom.Name = "_SampleForm_UltraFormManager_Dock_Area_Bottom"
+        '
+        '_SampleForm_UltraFormManager_Dock_Area_Left
+        '
+        Me._SampleForm_UltraFormManager_Dock_Area_Left.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._SampleForm_UltraFormManager_Dock_Area_Left.BackColor = System.Drawing.SystemColors.Control
+        Me._SampleForm_UltraFormManager_Dock_Area_Left.DockedPosition = Infragistics.Win.UltraWinForm.DockedPosition.Left
+        Me._SampleForm_UltraFormManager_Dock_Area_Left.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._SampleForm_UltraFormManager_Dock_Area_Left.FormManager = Me.ultraFormManager1
+        Me._SampleForm_UltraFormManager_Dock_Area_Left.InitialResizeAreaExtent = 8
+        resources.ApplyResources(Me._SampleForm_UltraFormManager_Dock_Area_Left, "_SampleForm_UltraFormManager_Dock_Area_Left")
+        Me._SampleForm_UltraFormManager_Dock_Area_Left.Name = "_SampleForm_UltraFormManager_Dock_Area_Left"
+        '
+        '_SampleForm_UltraFormManager_Dock_Area_Right
+        '
+        Me._SampleForm_UltraFormManager_Dock_Area_Right.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._SampleForm_UltraFormManager_Dock_Area_Right.BackColor = System.Drawing.SystemColors.Control
+        Me._SampleForm_UltraFormManager_Dock_Area_Right.DockedPosition = Infragistics.Win.UltraWinForm.DockedPosition.Right
+        Me._SampleForm_UltraFormManager_Dock_Area_Right.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._SampleForm_UltraFormManager_Dock_Area_Right.FormManager = Me.ultraFormManager1
+        Me._SampleForm_UltraFormManager_Dock_Area_Right.InitialResizeAreaExtent = 8
+        resources.ApplyResources(Me._SampleForm_UltraFormManager_Dock_Area_Right, "_SampleForm_UltraFormManager_Dock_Area_Right")
+        Me._SampleForm_UltraFormManager_Dock_Area_Right.Name = "_SampleForm_UltraFormManager_Dock_Area_Right"
+        '
+        'MainPanel
+        '
+        Me.MainPanel.ClientArea.Controls.Add(Me.PanelCenter)
+        Me.MainPanel.ClientArea.Controls.Add(Me.SplitterRight)
+        Me.MainPanel.ClientArea.Controls.Add(Me.PanelRight)
+        Me.MainPanel.ClientArea.Controls.Add(Me.SplitterTop)
+        Me.MainPanel.ClientArea.Controls.Add(Me.PanelTop)
+        resources.ApplyResources(Me.MainPanel, "MainPanel")
+        Me.MainPanel.Name = "MainPanel"
+        '
+        'SplitterRight
+        '
+        Me.SplitterRight.BackColor = System.Drawing.SystemColors.Control
+        resources.ApplyResources(Me.SplitterRight, "SplitterRight")
+        Me.SplitterRight.Name = "SplitterRight"
+        Me.SplitterRight.RestoreExtent = 250
+        '
+        'PanelRight
+        '
+        Appearance4.BackColor = System.Drawing.Color.Transparent
+        Me.PanelRight.Appearance = Appearance4
+        Me.PanelRight.AutoScroll = True
+        Me.PanelRight.BorderStyle = Infragistics.Win.UIElementBorderStyle.None
+        '
+        'PanelRight.ClientArea
+        '
+        Me.PanelRight.ClientArea.Controls.Add(Me.btnReset)
+        Me.PanelRight.ClientArea.Controls.Add(Me.speedEditor)
+        Me.PanelRight.ClientArea.Controls.Add(Me.btnStartService)
+        resources.ApplyResources(Me.PanelRight, "PanelRight")
+        Me.PanelRight.Name = "PanelRight"
+        '
+        'btnReset
+        '
+        resources.ApplyResources(Me.btnReset, "btnReset")
+        Me.btnReset.Name = "btnReset"
+        Me.btnReset.ShowFocusRect = False
+        '
+        'speedEditor
+        '
+        resources.ApplyResources(Me.speedEditor, "speedEditor")
+        Me.speedEditor.BackColor = System.Drawing.Color.Transparent
+        Me.speedEditor.Name = "speedEditor"
+        Me.speedEditor.PropertyName = "Update Speed"
+        Me.speedEditor.PropertyValue = 10.0R
+        Me.speedEditor.PropertyValueFormat = "{0:N0}"
+        Me.speedEditor.PropertyValueMax = 500.0R
+        Me.speedEditor.PropertyValueMin = 10.0R
+        '
+        'btnStartService
+        '
+        resources.ApplyResources(Me.btnStartService, "btnStartService")
+        Me.btnStartService.Name = "btnStartService"
+        Me.btnStartService.ShowFocusRect = False
+        '
+        'SplitterTop
+        '
+        Me.SplitterTop.BackColor = System.Drawing.SystemColors.Control
+        resources.ApplyResources(Me.SplitterTop, "SplitterTop")
+        Me.SplitterTop.Name = "SplitterTop"
+        Me.SplitterTop.RestoreExtent = 100
+        '
+        'PanelTop
+        '
+        Me.PanelTop.BorderStyle = Infragistics.Win.UIElementBorderStyle.None
+        '
+        'PanelTop.ClientArea
+        '
+        Me.PanelTop.ClientArea.Controls.Add(Me.sampleInfo)
+        resources.ApplyResources(Me.PanelTop, "PanelTop")
+        Me.PanelTop.Name = "PanelTop"
+        Me.PanelTop.Tag = "Top"
+        '
+        'sampleInfo
+        '
+        Me.sampleInfo.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.sampleInfo, "sampleInfo")
+        Me.sampleInfo.Name = "sampleInfo"
+        Me.sampleInfo.SampleCodeCSharp = Nothing
+        Me.sampleInfo.SampleCodeVBasic = ""
+        Me.sampleInfo.SampleDescription = ""
+        Me.sampleInfo.SampleTitle = "Code Sample Viewer"
+        '
+        'SampleForm
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.Controls.Add(Me.MainPanel)
+        Me.Controls.Add(Me._SampleForm_UltraFormManager_Dock_Area_Left)
+        Me.Controls.Add(Me._SampleForm_UltraFormManager_Dock_Area_Right)
+        Me.Controls.Add(Me._SampleForm_UltraFormManager_Dock_Area_Top)
+        Me.Controls.Add(Me._SampleForm_UltraFormManager_Dock_Area_Bottom)
+        Me.Name = "SampleForm"
+        Me.PanelCenter.ResumeLayout(False)
+        CType(Me.ultraFormManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MainPanel.ClientArea.ResumeLayout(False)
+        Me.MainPanel.ResumeLayout(False)
+        Me.PanelRight.ClientArea.ResumeLayout(False)
+        Me.PanelRight.ResumeLayout(False)
+        Me.PanelTop.ClientArea.ResumeLayout(False)
+        Me.PanelTop.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Private WithEvents PanelCenter As Infragistics.Win.Misc.UltraPanel
+    Private WithEvents ultraFormManager1 As Infragistics.Win.UltraWinForm.UltraFormManager
+
+    Private WithEvents MainPanel As Infragistics.Win.Misc.UltraPanel
+    Private WithEvents SplitterRight As Infragistics.Win.Misc.UltraSplitter
+    Private WithEvents PanelRight As Infragistics.Win.Misc.UltraPanel
+    Private WithEvents btnReset As Infragistics.Win.Misc.UltraButton
+    Private WithEvents speedEditor As Extension.PropertyNumericEditor
+    Private WithEvents btnStartService As Infragistics.Win.Misc.UltraButton
+    Private WithEvents SplitterTop As Infragistics.Win.Misc.UltraSplitter
+    Private WithEvents PanelTop As Infragistics.Win.Misc.UltraPanel
+    Private WithEvents sampleInfo As Extension.SampleInfoControl
+
+    Private WithEvents _SampleForm_UltraFormManager_Dock_Area_Left As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Private WithEvents _SampleForm_UltraFormManager_Dock_Area_Right As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Private WithEvents _SampleForm_UltraFormManager_Dock_Area_Top As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Private WithEvents _SampleForm_UltraFormManager_Dock_Area_Bottom As Infragistics.Win.UltraWinForm.UltraFormDockArea
+End Class

@@ -1,0 +1,300 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class SamplesForm
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance2 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance3 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance4 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(SamplesForm))
+        Me.UltraFormManager1 = New Infragistics.Win.UltraWinForm.UltraFormManager(Me.components)
+        Me._Form1_UltraFormManager_Dock_Area_Left = New Infragistics.Win.UltraWinForm.UltraFormDockArea()
+        Me._Form1_UltraFormManager_Dock_Area_Right = New Infragistics.Win.UltraWinForm.UltraFormDockArea()
+        Me._Form1_UltraFormManager_Dock_Area_Top = New Infragistics.Win.UltraWinForm.UltraFormDockArea()
+        Me._Form1_UltraFormManager_Dock_Area_Bottom = New Infragistics.Win.UltraWinForm.UltraFormDockArea()
+        Me.MainPanel = New Infragistics.Win.Misc.UltraPanel()
+        Me.PanelCenter = New Infragistics.Win.Misc.UltraPanel()
+        Me.SplitterRight = New Infragistics.Win.Misc.UltraSplitter()
+        Me.PanelRight = New Infragistics.Win.Misc.UltraPanel()
+        Me.tableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
+        Me.utbLabelExtent = New Infragistics.Win.UltraWinEditors.UltraTrackBar()
+        Me.lblLabelsPosition = New Infragistics.Win.Misc.UltraLabel()
+        Me.lblLeaderLineMargin = New Infragistics.Win.Misc.UltraLabel()
+        Me.lblLabelExtent = New Infragistics.Win.Misc.UltraLabel()
+        Me.lblLeaderLineType = New Infragistics.Win.Misc.UltraLabel()
+        Me.utbLeaderLineMargin = New Infragistics.Win.UltraWinEditors.UltraTrackBar()
+        Me.pnlLegend = New System.Windows.Forms.Panel()
+        Me.cboLabelsPosition = New Infragistics.Win.UltraWinEditors.UltraComboEditor()
+        Me.cboLeaderLineType = New Infragistics.Win.UltraWinEditors.UltraComboEditor()
+        Me.SplitterTop = New Infragistics.Win.Misc.UltraSplitter()
+        Me.PanelTop = New Infragistics.Win.Misc.UltraPanel()
+        Me.sampleInfo = New Infragistics.Extension.SampleInfoControl()
+        CType(Me.UltraFormManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MainPanel.ClientArea.SuspendLayout()
+        Me.MainPanel.SuspendLayout()
+        Me.PanelCenter.SuspendLayout()
+        Me.PanelRight.ClientArea.SuspendLayout()
+        Me.PanelRight.SuspendLayout()
+        Me.tableLayoutPanel1.SuspendLayout()
+        CType(Me.utbLabelExtent, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.utbLeaderLineMargin, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboLabelsPosition, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboLeaderLineType, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelTop.ClientArea.SuspendLayout()
+        Me.PanelTop.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'UltraFormManager1
+        '
+        Me.UltraFormManager1.Form = Me
+        Me.UltraFormManager1.FormStyleSettings.FormDisplayStyle = Infragistics.Win.UltraWinToolbars.FormDisplayStyle.RoundedTopCorners
+        Me.UltraFormManager1.FormStyleSettings.Style = Infragistics.Win.UltraWinForm.UltraFormStyle.ControlBox
+        Me.UltraFormManager1.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        '_Form1_UltraFormManager_Dock_Area_Left
+        '
+        Me._Form1_UltraFormManager_Dock_Area_Left.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Form1_UltraFormManager_Dock_Area_Left.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me._Form1_UltraFormManager_Dock_Area_Left.DockedPosition = Infragistics.Win.UltraWinForm.DockedPosition.Left
+        Me._Form1_UltraFormManager_Dock_Area_Left.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Form1_UltraFormManager_Dock_Area_Left.FormManager = Me.UltraFormManager1
+        Me._Form1_UltraFormManager_Dock_Area_Left.InitialResizeAreaExtent = 1
+        resources.ApplyResources(Me._Form1_UltraFormManager_Dock_Area_Left, "_Form1_UltraFormManager_Dock_Area_Left")
+        Me._Form1_UltraFormManager_Dock_Area_Left.Name = "_Form1_UltraFormManager_Dock_Area_Left"
+        '
+        '_Form1_UltraFormManager_Dock_Area_Right
+        '
+        Me._Form1_UltraFormManager_Dock_Area_Right.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Form1_UltraFormManager_Dock_Area_Right.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me._Form1_UltraFormManager_Dock_Area_Right.DockedPosition = Infragistics.Win.UltraWinForm.DockedPosition.Right
+        Me._Form1_UltraFormManager_Dock_Area_Right.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Form1_UltraFormManager_Dock_Area_Right.FormManager = Me.UltraFormManager1
+        Me._Form1_UltraFormManager_Dock_Area_Right.InitialResizeAreaExtent = 1
+        resources.ApplyResources(Me._Form1_UltraFormManager_Dock_Area_Right, "_Form1_UltraFormManager_Dock_Area_Right")
+        Me._Form1_UltraFormManager_Dock_Area_Right.Name = "_Form1_UltraFormManager_Dock_Area_Right"
+        '
+        '_Form1_UltraFormManager_Dock_Area_Top
+        '
+        Me._Form1_UltraFormManager_Dock_Area_Top.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Form1_UltraFormManager_Dock_Area_Top.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me._Form1_UltraFormManager_Dock_Area_Top.DockedPosition = Infragistics.Win.UltraWinForm.DockedPosition.Top
+        Me._Form1_UltraFormManager_Dock_Area_Top.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Form1_UltraFormManager_Dock_Area_Top.FormManager = Me.UltraFormManager1
+        resources.ApplyResources(Me._Form1_UltraFormManager_Dock_Area_Top, "_Form1_UltraFormManager_Dock_Area_Top")
+        Me._Form1_UltraFormManager_Dock_Area_Top.Name = "_Form1_UltraFormManager_Dock_Area_Top"
+        '
+        '_Form1_UltraFormManager_Dock_Area_Bottom
+        '
+        Me._Form1_UltraFormManager_Dock_Area_Bottom.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Form1_UltraFormManager_Dock_Area_Bottom.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me._Form1_UltraFormManager_Dock_Area_Bottom.DockedPosition = Infragistics.Win.UltraWinForm.DockedPosition.Bottom
+        Me._Form1_UltraFormManager_Dock_Area_Bottom.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Form1_UltraFormManager_Dock_Area_Bottom.FormManager = Me.UltraFormManager1
+        Me._Form1_UltraFormManager_Dock_Area_Bottom.InitialResizeAreaExtent = 1
+        resources.ApplyResources(Me._Form1_UltraFormManager_Dock_Area_Bottom, "_Form1_UltraFormManager_Dock_Area_Bottom")
+        Me._Form1_UltraFormManager_Dock_Area_Bottom.Name = "_Form1_UltraFormManager_Dock_Area_Bottom"
+        '
+        'MainPanel
+        '
+        Me.MainPanel.ClientArea.Controls.Add(Me.PanelCenter)
+        Me.MainPanel.ClientArea.Controls.Add(Me.SplitterRight)
+        Me.MainPanel.ClientArea.Controls.Add(Me.PanelRight)
+        Me.MainPanel.ClientArea.Controls.Add(Me.SplitterTop)
+        Me.MainPanel.ClientArea.Controls.Add(Me.PanelTop)
+        resources.ApplyResources(Me.MainPanel, "MainPanel")
+        Me.MainPanel.Name = "MainPanel"
+        '
+        'PanelCenter
+        '
+        resources.ApplyResources(Me.PanelCenter, "PanelCenter")
+        Me.PanelCenter.Name = "PanelCenter"
+        '
+        'SplitterRight
+        '
+        Me.SplitterRight.BackColor = System.Drawing.SystemColors.Control
+        resources.ApplyResources(Me.SplitterRight, "SplitterRight")
+        Me.SplitterRight.Name = "SplitterRight"
+        Me.SplitterRight.RestoreExtent = 240
+        '
+        'PanelRight
+        '
+        Me.PanelRight.ClientArea.Controls.Add(Me.tableLayoutPanel1)
+        resources.ApplyResources(Me.PanelRight, "PanelRight")
+        Me.PanelRight.Name = "PanelRight"
+        '
+        'tableLayoutPanel1
+        '
+        Me.tableLayoutPanel1.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.tableLayoutPanel1, "tableLayoutPanel1")
+        Me.tableLayoutPanel1.Controls.Add(Me.utbLabelExtent, 3, 1)
+        Me.tableLayoutPanel1.Controls.Add(Me.lblLabelsPosition, 1, 3)
+        Me.tableLayoutPanel1.Controls.Add(Me.lblLeaderLineMargin, 1, 7)
+        Me.tableLayoutPanel1.Controls.Add(Me.lblLabelExtent, 1, 1)
+        Me.tableLayoutPanel1.Controls.Add(Me.lblLeaderLineType, 1, 5)
+        Me.tableLayoutPanel1.Controls.Add(Me.utbLeaderLineMargin, 3, 7)
+        Me.tableLayoutPanel1.Controls.Add(Me.pnlLegend, 1, 9)
+        Me.tableLayoutPanel1.Controls.Add(Me.cboLabelsPosition, 3, 3)
+        Me.tableLayoutPanel1.Controls.Add(Me.cboLeaderLineType, 3, 5)
+        Me.tableLayoutPanel1.Name = "tableLayoutPanel1"
+        '
+        'utbLabelExtent
+        '
+        resources.ApplyResources(Me.utbLabelExtent, "utbLabelExtent")
+        Me.utbLabelExtent.MaxValue = 100
+        Me.utbLabelExtent.MinValue = 15
+        Me.utbLabelExtent.Name = "utbLabelExtent"
+        Me.utbLabelExtent.Padding = New System.Drawing.Size(1, 2)
+        Me.utbLabelExtent.Value = 40
+        Me.utbLabelExtent.ValueObject = 40
+        '
+        'lblLabelsPosition
+        '
+        resources.ApplyResources(Me.lblLabelsPosition, "lblLabelsPosition")
+        resources.ApplyResources(Appearance1, "Appearance1")
+        Me.lblLabelsPosition.Appearance = Appearance1
+        Me.lblLabelsPosition.Name = "lblLabelsPosition"
+        '
+        'lblLeaderLineMargin
+        '
+        resources.ApplyResources(Me.lblLeaderLineMargin, "lblLeaderLineMargin")
+        resources.ApplyResources(Appearance2, "Appearance2")
+        Me.lblLeaderLineMargin.Appearance = Appearance2
+        Me.lblLeaderLineMargin.Name = "lblLeaderLineMargin"
+        '
+        'lblLabelExtent
+        '
+        resources.ApplyResources(Me.lblLabelExtent, "lblLabelExtent")
+        resources.ApplyResources(Appearance3, "Appearance3")
+        Me.lblLabelExtent.Appearance = Appearance3
+        Me.lblLabelExtent.Name = "lblLabelExtent"
+        '
+        'lblLeaderLineType
+        '
+        resources.ApplyResources(Me.lblLeaderLineType, "lblLeaderLineType")
+        resources.ApplyResources(Appearance4, "Appearance4")
+        Me.lblLeaderLineType.Appearance = Appearance4
+        Me.lblLeaderLineType.Name = "lblLeaderLineType"
+        '
+        'utbLeaderLineMargin
+        '
+        resources.ApplyResources(Me.utbLeaderLineMargin, "utbLeaderLineMargin")
+        Me.utbLeaderLineMargin.MaxValue = 17
+        Me.utbLeaderLineMargin.Name = "utbLeaderLineMargin"
+        Me.utbLeaderLineMargin.Padding = New System.Drawing.Size(1, 2)
+        Me.utbLeaderLineMargin.Value = 6
+        Me.utbLeaderLineMargin.ValueObject = 6
+        '
+        'pnlLegend
+        '
+        resources.ApplyResources(Me.pnlLegend, "pnlLegend")
+        Me.tableLayoutPanel1.SetColumnSpan(Me.pnlLegend, 3)
+        Me.pnlLegend.Name = "pnlLegend"
+        '
+        'cboLabelsPosition
+        '
+        resources.ApplyResources(Me.cboLabelsPosition, "cboLabelsPosition")
+        Me.cboLabelsPosition.DropDownStyle = Infragistics.Win.DropDownStyle.DropDownList
+        Me.cboLabelsPosition.Name = "cboLabelsPosition"
+        '
+        'cboLeaderLineType
+        '
+        resources.ApplyResources(Me.cboLeaderLineType, "cboLeaderLineType")
+        Me.cboLeaderLineType.DropDownStyle = Infragistics.Win.DropDownStyle.DropDownList
+        Me.cboLeaderLineType.Name = "cboLeaderLineType"
+        '
+        'SplitterTop
+        '
+        Me.SplitterTop.BackColor = System.Drawing.SystemColors.Control
+        resources.ApplyResources(Me.SplitterTop, "SplitterTop")
+        Me.SplitterTop.Name = "SplitterTop"
+        Me.SplitterTop.RestoreExtent = 80
+        '
+        'PanelTop
+        '
+        Me.PanelTop.ClientArea.Controls.Add(Me.sampleInfo)
+        resources.ApplyResources(Me.PanelTop, "PanelTop")
+        Me.PanelTop.Name = "PanelTop"
+        '
+        'sampleInfo
+        '
+        Me.sampleInfo.BackColor = System.Drawing.Color.White
+        Me.sampleInfo.CodeViewerFilePathCS = Nothing
+        Me.sampleInfo.CodeViewerFilePathVB = Nothing
+        resources.ApplyResources(Me.sampleInfo, "sampleInfo")
+        Me.sampleInfo.Name = "sampleInfo"
+        Me.sampleInfo.SampleCodeCSharp = Nothing
+        Me.sampleInfo.SampleCodeVBasic = ""
+        Me.sampleInfo.SampleDescription = ""
+        Me.sampleInfo.SampleTitle = "Code Sample Viewer"
+        '
+        'SamplesForm
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
+        Me.Controls.Add(Me.MainPanel)
+        Me.Controls.Add(Me._Form1_UltraFormManager_Dock_Area_Left)
+        Me.Controls.Add(Me._Form1_UltraFormManager_Dock_Area_Right)
+        Me.Controls.Add(Me._Form1_UltraFormManager_Dock_Area_Top)
+        Me.Controls.Add(Me._Form1_UltraFormManager_Dock_Area_Bottom)
+        Me.Name = "SamplesForm"
+        CType(Me.UltraFormManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MainPanel.ClientArea.ResumeLayout(False)
+        Me.MainPanel.ResumeLayout(False)
+        Me.PanelCenter.ResumeLayout(False)
+        Me.PanelRight.ClientArea.ResumeLayout(False)
+        Me.PanelRight.ResumeLayout(False)
+        Me.tableLayoutPanel1.ResumeLayout(False)
+        Me.tableLayoutPanel1.PerformLayout()
+        CType(Me.utbLabelExtent, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.utbLeaderLineMargin, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboLabelsPosition, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboLeaderLineType, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelTop.ClientArea.ResumeLayout(False)
+        Me.PanelTop.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents UltraFormManager1 As Infragistics.Win.UltraWinForm.UltraFormManager
+    Friend WithEvents _Form1_UltraFormManager_Dock_Area_Left As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Friend WithEvents _Form1_UltraFormManager_Dock_Area_Right As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Friend WithEvents _Form1_UltraFormManager_Dock_Area_Top As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Friend WithEvents _Form1_UltraFormManager_Dock_Area_Bottom As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Friend WithEvents MainPanel As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents SplitterTop As Infragistics.Win.Misc.UltraSplitter
+    Friend WithEvents PanelTop As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents SplitterRight As Infragistics.Win.Misc.UltraSplitter
+    Friend WithEvents PanelRight As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents PanelCenter As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents sampleInfo As Infragistics.Extension.SampleInfoControl
+    Private WithEvents tableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Private WithEvents utbLabelExtent As Win.UltraWinEditors.UltraTrackBar
+    Private WithEvents lblLabelsPosition As Win.Misc.UltraLabel
+    Private WithEvents lblLeaderLineMargin As Win.Misc.UltraLabel
+    Private WithEvents lblLabelExtent As Win.Misc.UltraLabel
+    Private WithEvents lblLeaderLineType As Win.Misc.UltraLabel
+    Private WithEvents utbLeaderLineMargin As Win.UltraWinEditors.UltraTrackBar
+    Private WithEvents pnlLegend As System.Windows.Forms.Panel
+    Private WithEvents cboLabelsPosition As Win.UltraWinEditors.UltraComboEditor
+    Private WithEvents cboLeaderLineType As Win.UltraWinEditors.UltraComboEditor
+End Class

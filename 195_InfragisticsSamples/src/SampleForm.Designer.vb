@@ -1,0 +1,223 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class SampleForm
+	Inherits System.Windows.Forms.Form
+
+	''' <summary>
+	''' Required designer variable.
+	''' </summary>
+	Private components As System.ComponentModel.IContainer = Nothing
+
+	''' <summary>
+	''' Clean up any resources being used.
+	''' </summary>
+	''' <param name="disposing">true if managed resources should be disposed; otherwise, false.</param>
+	<System.Diagnostics.DebuggerNonUserCode()> _
+	Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+		Try
+			If disposing AndAlso (components IsNot Nothing) Then
+				components.Dispose()
+			End If
+		Finally
+			MyBase.Dispose(disposing)
+		End Try
+	End Sub
+
+	#Region "Windows Form Designer generated code"
+
+	''' <summary>
+	''' Required method for Designer support - do not modify
+	''' the contents of this method with the code editor.
+	''' </summary>
+	<System.Diagnostics.DebuggerStepThrough()> _
+	Private Sub InitializeComponent()
+		Me.components = New System.ComponentModel.Container()
+		Dim resources As New System.ComponentModel.ComponentResourceManager(GetType(SampleForm))
+		Me.ultraFormManager1 = New Win.UltraWinForm.UltraFormManager(Me.components)
+		Me._CardView_UltraFormManager_Dock_Area_Top = New Win.UltraWinForm.UltraFormDockArea
+		Me._CardView_UltraFormManager_Dock_Area_Bottom = New Win.UltraWinForm.UltraFormDockArea
+		Me._CardView_UltraFormManager_Dock_Area_Left = New Win.UltraWinForm.UltraFormDockArea
+		Me._CardView_UltraFormManager_Dock_Area_Right = New Win.UltraWinForm.UltraFormDockArea
+		Me.MainPanel = New Win.Misc.UltraPanel
+		Me.PanelCenter = New Win.Misc.UltraPanel
+		Me.tableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel
+		Me.SplitterRight = New Win.Misc.UltraSplitter
+		Me.PanelRight = New Win.Misc.UltraPanel
+		Me.SplitterTop = New Win.Misc.UltraSplitter
+		Me.PanelTop = New Win.Misc.UltraPanel
+		Me.sampleInfo = New Infragistics.Extension.SampleInfoControl
+		Me.btnResetZoom = New Win.Misc.UltraButton
+		CType(Me.ultraFormManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+		Me.MainPanel.ClientArea.SuspendLayout()
+		Me.MainPanel.SuspendLayout()
+		Me.PanelCenter.ClientArea.SuspendLayout()
+		Me.PanelCenter.SuspendLayout()
+		Me.PanelRight.SuspendLayout()
+		Me.PanelTop.ClientArea.SuspendLayout()
+		Me.PanelTop.SuspendLayout()
+		Me.SuspendLayout()
+		'
+		'ultraFormManager1
+		'
+		Me.ultraFormManager1.Form = Me
+		Me.ultraFormManager1.FormStyleSettings.FormDisplayStyle = Win.UltraWinToolbars.FormDisplayStyle.System
+		Me.ultraFormManager1.UseOsThemes = Win.DefaultableBoolean.[False]
+		'
+		'_CardView_UltraFormManager_Dock_Area_Top
+		'
+		Me._CardView_UltraFormManager_Dock_Area_Top.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+		Me._CardView_UltraFormManager_Dock_Area_Top.BackColor = System.Drawing.SystemColors.Control
+		Me._CardView_UltraFormManager_Dock_Area_Top.DockedPosition = Win.UltraWinForm.DockedPosition.Top
+		Me._CardView_UltraFormManager_Dock_Area_Top.ForeColor = System.Drawing.SystemColors.ControlText
+		Me._CardView_UltraFormManager_Dock_Area_Top.FormManager = Me.ultraFormManager1
+		resources.ApplyResources(Me._CardView_UltraFormManager_Dock_Area_Top, "_CardView_UltraFormManager_Dock_Area_Top")
+		Me._CardView_UltraFormManager_Dock_Area_Top.Name = "_CardView_UltraFormManager_Dock_Area_Top"
+		'
+		'_CardView_UltraFormManager_Dock_Area_Bottom
+		'
+		Me._CardView_UltraFormManager_Dock_Area_Bottom.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+		Me._CardView_UltraFormManager_Dock_Area_Bottom.BackColor = System.Drawing.SystemColors.Control
+		Me._CardView_UltraFormManager_Dock_Area_Bottom.DockedPosition = Win.UltraWinForm.DockedPosition.Bottom
+		Me._CardView_UltraFormManager_Dock_Area_Bottom.ForeColor = System.Drawing.SystemColors.ControlText
+		Me._CardView_UltraFormManager_Dock_Area_Bottom.FormManager = Me.ultraFormManager1
+		Me._CardView_UltraFormManager_Dock_Area_Bottom.InitialResizeAreaExtent = 8
+		resources.ApplyResources(Me._CardView_UltraFormManager_Dock_Area_Bottom, "_CardView_UltraFormManager_Dock_Area_Bottom")
+		Me._CardView_UltraFormManager_Dock_Area_Bottom.Name = "_CardView_UltraFormManager_Dock_Area_Bottom"
+		'
+		'_CardView_UltraFormManager_Dock_Area_Left
+		'
+		Me._CardView_UltraFormManager_Dock_Area_Left.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+		Me._CardView_UltraFormManager_Dock_Area_Left.BackColor = System.Drawing.SystemColors.Control
+		Me._CardView_UltraFormManager_Dock_Area_Left.DockedPosition = Win.UltraWinForm.DockedPosition.Left
+		Me._CardView_UltraFormManager_Dock_Area_Left.ForeColor = System.Drawing.SystemColors.ControlText
+		Me._CardView_UltraFormManager_Dock_Area_Left.FormManager = Me.ultraFormManager1
+		Me._CardView_UltraFormManager_Dock_Area_Left.InitialResizeAreaExtent = 8
+		resources.ApplyResources(Me._CardView_UltraFormManager_Dock_Area_Left, "_CardView_UltraFormManager_Dock_Area_Left")
+		Me._CardView_UltraFormManager_Dock_Area_Left.Name = "_CardView_UltraFormManager_Dock_Area_Left"
+		'
+		'_CardView_UltraFormManager_Dock_Area_Right
+		'
+		Me._CardView_UltraFormManager_Dock_Area_Right.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+		Me._CardView_UltraFormManager_Dock_Area_Right.BackColor = System.Drawing.SystemColors.Control
+		Me._CardView_UltraFormManager_Dock_Area_Right.DockedPosition = Win.UltraWinForm.DockedPosition.Right
+		Me._CardView_UltraFormManager_Dock_Area_Right.ForeColor = System.Drawing.SystemColors.ControlText
+		Me._CardView_UltraFormManager_Dock_Area_Right.FormManager = Me.ultraFormManager1
+		Me._CardView_UltraFormManager_Dock_Area_Right.InitialResizeAreaExtent = 8
+		resources.ApplyResources(Me._CardView_UltraFormManager_Dock_Area_Right, "_CardView_UltraFormManager_Dock_Area_Right")
+		Me._CardView_UltraFormManager_Dock_Area_Right.Name = "_CardView_UltraFormManager_Dock_Area_Right"
+		'
+		'MainPanel
+		'
+		'
+		'MainPanel.ClientArea
+		'
+		Me.MainPanel.ClientArea.Controls.Add(Me.PanelCenter)
+		Me.MainPanel.ClientArea.Controls.Add(Me.SplitterRight)
+		Me.MainPanel.ClientArea.Controls.Add(Me.PanelRight)
+		Me.MainPanel.ClientArea.Controls.Add(Me.SplitterTop)
+		Me.MainPanel.ClientArea.Controls.Add(Me.PanelTop)
+		resources.ApplyResources(Me.MainPanel, "MainPanel")
+		Me.MainPanel.Name = "MainPanel"
+		'
+		'PanelCenter
+		'
+		Me.PanelCenter.BorderStyle = Infragistics.Win.UIElementBorderStyle.None
+		'
+		'PanelCenter.ClientArea
+		'
+		Me.PanelCenter.ClientArea.Controls.Add(Me.tableLayoutPanel1)
+		resources.ApplyResources(Me.PanelCenter, "PanelCenter")
+		Me.PanelCenter.Name = "PanelCenter"
+		'
+		'tableLayoutPanel1
+		'
+		Me.tableLayoutPanel1.BackColor = System.Drawing.Color.Transparent
+		resources.ApplyResources(Me.tableLayoutPanel1, "tableLayoutPanel1")
+		Me.tableLayoutPanel1.Name = "tableLayoutPanel1"
+		'
+		'SplitterRight
+		'
+		Me.SplitterRight.BackColor = System.Drawing.SystemColors.Control
+		resources.ApplyResources(Me.SplitterRight, "SplitterRight")
+		Me.SplitterRight.Name = "SplitterRight"
+		Me.SplitterRight.RestoreExtent = 320
+		'
+		'PanelRight
+		'
+		Me.PanelRight.AutoScroll = True
+		Me.PanelRight.BorderStyle = Infragistics.Win.UIElementBorderStyle.None
+		resources.ApplyResources(Me.PanelRight, "PanelRight")
+		Me.PanelRight.Name = "PanelRight"
+		'
+		'SplitterTop
+		'
+		Me.SplitterTop.BackColor = System.Drawing.SystemColors.Control
+		resources.ApplyResources(Me.SplitterTop, "SplitterTop")
+		Me.SplitterTop.Name = "SplitterTop"
+		Me.SplitterTop.RestoreExtent = 100
+		'
+		'PanelTop
+		'
+		Me.PanelTop.BorderStyle = Infragistics.Win.UIElementBorderStyle.None
+		'
+		'PanelTop.ClientArea
+		'
+		Me.PanelTop.ClientArea.Controls.Add(Me.sampleInfo)
+		Me.PanelTop.ClientArea.Controls.Add(Me.btnResetZoom)
+		resources.ApplyResources(Me.PanelTop, "PanelTop")
+		Me.PanelTop.Name = "PanelTop"
+		Me.PanelTop.Tag = "Top"
+		'
+		'sampleInfo
+		'
+		resources.ApplyResources(Me.sampleInfo, "sampleInfo")
+		Me.sampleInfo.BackColor = System.Drawing.Color.Transparent
+		Me.sampleInfo.Name = "sampleInfo"
+		Me.sampleInfo.SampleCodeCSharp = ""
+		Me.sampleInfo.SampleCodeVBasic = ""
+		Me.sampleInfo.SampleDescription = ""
+		Me.sampleInfo.SampleTitle = "Code Sample Viewer"
+		'
+		'btnResetZoom
+		'
+		resources.ApplyResources(Me.btnResetZoom, "btnResetZoom")
+		Me.btnResetZoom.Name = "btnResetZoom"
+		Me.btnResetZoom.ShowFocusRect = False
+		'
+		'SampleForm
+		'
+		resources.ApplyResources(Me, "$this")
+		Me.Controls.Add(Me.MainPanel)
+		Me.Controls.Add(Me._CardView_UltraFormManager_Dock_Area_Left)
+		Me.Controls.Add(Me._CardView_UltraFormManager_Dock_Area_Right)
+		Me.Controls.Add(Me._CardView_UltraFormManager_Dock_Area_Top)
+		Me.Controls.Add(Me._CardView_UltraFormManager_Dock_Area_Bottom)
+		Me.Name = "SampleForm"
+		CType(Me.ultraFormManager1, System.ComponentModel.ISupportInitialize).EndInit()
+		Me.MainPanel.ClientArea.ResumeLayout(False)
+		Me.MainPanel.ResumeLayout(False)
+		Me.PanelCenter.ClientArea.ResumeLayout(False)
+		Me.PanelCenter.ResumeLayout(False)
+		Me.PanelRight.ResumeLayout(False)
+		Me.PanelTop.ClientArea.ResumeLayout(False)
+		Me.PanelTop.ResumeLayout(False)
+		Me.ResumeLayout(False)
+
+	End Sub
+
+	#End Region
+
+	Private WithEvents ultraFormManager1 As Infragistics.Win.UltraWinForm.UltraFormManager
+	Private WithEvents MainPanel As Infragistics.Win.Misc.UltraPanel
+	Private WithEvents PanelCenter As Infragistics.Win.Misc.UltraPanel
+	Private WithEvents tableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+	Private WithEvents SplitterRight As Infragistics.Win.Misc.UltraSplitter
+	Private WithEvents PanelRight As Infragistics.Win.Misc.UltraPanel
+	Private WithEvents SplitterTop As Infragistics.Win.Misc.UltraSplitter
+	Private WithEvents PanelTop As Infragistics.Win.Misc.UltraPanel
+	Private WithEvents sampleInfo As Infragistics.Extension.SampleInfoControl
+	Private WithEvents btnResetZoom As Infragistics.Win.Misc.UltraButton
+	Private WithEvents _CardView_UltraFormManager_Dock_Area_Left As Infragistics.Win.UltraWinForm.UltraFormDockArea
+	Private WithEvents _CardView_UltraFormManager_Dock_Area_Right As Infragistics.Win.UltraWinForm.UltraFormDockArea
+	Private WithEvents _CardView_UltraFormManager_Dock_Area_Top As Infragistics.Win.UltraWinForm.UltraFormDockArea
+	Private WithEvents _CardView_UltraFormManager_Dock_Area_Bottom As Infragistics.Win.UltraWinForm.UltraFormDockArea
+End Class

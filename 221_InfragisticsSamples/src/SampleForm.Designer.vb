@@ -1,0 +1,189 @@
+Partial Class SampleForm
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(SampleForm))
+        Me.UltraFormManager1 = New Infragistics.Win.UltraWinForm.UltraFormManager(Me.components)
+        Me._Form1_UltraFormManager_Dock_Area_Left = New Infragistics.Win.UltraWinForm.UltraFormDockArea()
+        Me._Form1_UltraFormManager_Dock_Area_Right = New Infragistics.Win.UltraWinForm.UltraFormDockArea()
+        Me._Form1_UltraFormManager_Dock_Area_Top = New Infragistics.Win.UltraWinForm.UltraFormDockArea()
+        Me._Form1_UltraFormManager_Dock_Area_Bottom = New Infragistics.Win.UltraWinForm.UltraFormDockArea()
+        Me.MainPanel = New Infragistics.Win.Misc.UltraPanel()
+        Me.PanelCenter = New Infragistics.Win.Misc.UltraPanel()
+        Me.UltraGeographicMap1 = New Infragistics.Win.DataVisualization.UltraGeographicMap()
+        Me.SplitterTop = New Infragistics.Win.Misc.UltraSplitter()
+        Me.PanelTop = New Infragistics.Win.Misc.UltraPanel()
+        Me.sampleInfo = New Infragistics.Extension.SampleInfoControl()
+        CType(Me.UltraFormManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MainPanel.ClientArea.SuspendLayout()
+        Me.MainPanel.SuspendLayout()
+        Me.PanelCenter.ClientArea.SuspendLayout()
+        Me.PanelCenter.SuspendLayout()
+        CType(Me.UltraGeographicMap1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelTop.ClientArea.SuspendLayout()
+        Me.PanelTop.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'UltraFormManager1
+        '
+        Me.UltraFormManager1.Form = Me
+        Me.UltraFormManager1.FormStyleSettings.FormDisplayStyle = CType(4, Infragistics.Win.UltraWinToolbars.FormDisplayStyle)
+        Me.UltraFormManager1.FormStyleSettings.Style = CType(9, Infragistics.Win.UltraWinForm.UltraFormStyle)
+        Me.UltraFormManager1.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        '_Form1_UltraFormManager_Dock_Area_Left
+        '
+        Me._Form1_UltraFormManager_Dock_Area_Left.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Form1_UltraFormManager_Dock_Area_Left.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me._Form1_UltraFormManager_Dock_Area_Left.DockedPosition = Infragistics.Win.UltraWinForm.DockedPosition.Left
+        Me._Form1_UltraFormManager_Dock_Area_Left.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Form1_UltraFormManager_Dock_Area_Left.FormManager = Me.UltraFormManager1
+        Me._Form1_UltraFormManager_Dock_Area_Left.InitialResizeAreaExtent = 1
+        resources.ApplyResources(Me._Form1_UltraFormManager_Dock_Area_Left, "_Form1_UltraFormManager_Dock_Area_Left")
+        Me._Form1_UltraFormManager_Dock_Area_Left.Name = "_Form1_UltraFormManager_Dock_Area_Left"
+        '
+        '_Form1_UltraFormManager_Dock_Area_Right
+        '
+        Me._Form1_UltraFormManager_Dock_Area_Right.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Form1_UltraFormManager_Dock_Area_Right.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me._Form1_UltraFormManager_Dock_Area_Right.DockedPosition = Infragistics.Win.UltraWinForm.DockedPosition.Right
+        Me._Form1_UltraFormManager_Dock_Area_Right.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Form1_UltraFormManager_Dock_Area_Right.FormManager = Me.UltraFormManager1
+        Me._Form1_UltraFormManager_Dock_Area_Right.InitialResizeAreaExtent = 1
+        resources.ApplyResources(Me._Form1_UltraFormManager_Dock_Area_Right, "_Form1_UltraFormManager_Dock_Area_Right")
+        Me._Form1_UltraFormManager_Dock_Area_Right.Name = "_Form1_UltraFormManager_Dock_Area_Right"
+        '
+        '_Form1_UltraFormManager_Dock_Area_Top
+        '
+        Me._Form1_UltraFormManager_Dock_Area_Top.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Form1_UltraFormManager_Dock_Area_Top.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me._Form1_UltraFormManager_Dock_Area_Top.DockedPosition = Infragistics.Win.UltraWinForm.DockedPosition.Top
+        Me._Form1_UltraFormManager_Dock_Area_Top.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Form1_UltraFormManager_Dock_Area_Top.FormManager = Me.UltraFormManager1
+        resources.ApplyResources(Me._Form1_UltraFormManager_Dock_Area_Top, "_Form1_UltraFormManager_Dock_Area_Top")
+        Me._Form1_UltraFormManager_Dock_Area_Top.Name = "_Form1_UltraFormManager_Dock_Area_Top"
+        '
+        '_Form1_UltraFormManager_Dock_Area_Bottom
+        '
+        Me._Form1_UltraFormManager_Dock_Area_Bottom.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Form1_UltraFormManager_Dock_Area_Bottom.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me._Form1_UltraFormManager_Dock_Area_Bottom.DockedPosition = Infragistics.Win.UltraWinForm.DockedPosition.Bottom
+        Me._Form1_UltraFormManager_Dock_Area_Bottom.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Form1_UltraFormManager_Dock_Area_Bottom.FormManager = Me.UltraFormManager1
+        Me._Form1_UltraFormManager_Dock_Area_Bottom.InitialResizeAreaExtent = 1
+        resources.ApplyResources(Me._Form1_UltraFormManager_Dock_Area_Bottom, "_Form1_UltraFormManager_Dock_Area_Bottom")
+        Me._Form1_UltraFormManager_Dock_Area_Bottom.Name = "_Form1_UltraFormManager_Dock_Area_Bottom"
+        '
+        'MainPanel
+        '
+        '
+        'MainPanel.ClientArea
+        '
+        Me.MainPanel.ClientArea.Controls.Add(Me.PanelCenter)
+        Me.MainPanel.ClientArea.Controls.Add(Me.SplitterTop)
+        Me.MainPanel.ClientArea.Controls.Add(Me.PanelTop)
+        resources.ApplyResources(Me.MainPanel, "MainPanel")
+        Me.MainPanel.Name = "MainPanel"
+        '
+        'PanelCenter
+        '
+        '
+        'PanelCenter.ClientArea
+        '
+        Me.PanelCenter.ClientArea.Controls.Add(Me.UltraGeographicMap1)
+        resources.ApplyResources(Me.PanelCenter, "PanelCenter")
+        Me.PanelCenter.Name = "PanelCenter"
+        '
+        'UltraGeographicMap1
+        '
+        Me.UltraGeographicMap1.BackColor = System.Drawing.Color.White
+        Me.UltraGeographicMap1.CrosshairPoint = New Infragistics.Win.DataVisualization.Point(Double.NaN, Double.NaN)
+        resources.ApplyResources(Me.UltraGeographicMap1, "UltraGeographicMap1")
+        Me.UltraGeographicMap1.DragModifier = Infragistics.Win.DataVisualization.ModifierKeys.Control
+        Me.UltraGeographicMap1.Name = "UltraGeographicMap1"
+        Me.UltraGeographicMap1.PreviewRect = New Infragistics.Win.DataVisualization.Rectangle(Double.PositiveInfinity, Double.PositiveInfinity, Double.NegativeInfinity, Double.NegativeInfinity)
+        Me.UltraGeographicMap1.WindowRectMinWidth = 0.000005R
+        Me.UltraGeographicMap1.WorldRect = New Infragistics.Win.DataVisualization.Rectangle(-180.0R, -85.051128779999994R, 360.0R, 170.10225756R)
+        Me.UltraGeographicMap1.Zoomable = True
+        '
+        'SplitterTop
+        '
+        Me.SplitterTop.BackColor = System.Drawing.SystemColors.Control
+        resources.ApplyResources(Me.SplitterTop, "SplitterTop")
+        Me.SplitterTop.Name = "SplitterTop"
+        Me.SplitterTop.RestoreExtent = 80
+        '
+        'PanelTop
+        '
+        '
+        'PanelTop.ClientArea
+        '
+        Me.PanelTop.ClientArea.Controls.Add(Me.sampleInfo)
+        resources.ApplyResources(Me.PanelTop, "PanelTop")
+        Me.PanelTop.Name = "PanelTop"
+        '
+        'sampleInfo
+        '
+        Me.sampleInfo.BackColor = System.Drawing.Color.White
+        Me.sampleInfo.CodeViewerFilePathCS = Nothing
+        Me.sampleInfo.CodeViewerFilePathVB = Nothing
+        resources.ApplyResources(Me.sampleInfo, "sampleInfo")
+        Me.sampleInfo.Name = "sampleInfo"
+        Me.sampleInfo.SampleCodeCSharp = Nothing
+        Me.sampleInfo.SampleCodeVBasic = ""
+        Me.sampleInfo.SampleDescription = ""
+        Me.sampleInfo.SampleTitle = "Code Sample Viewer"
+        '
+        'SampleForm
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
+        Me.Controls.Add(Me.MainPanel)
+        Me.Controls.Add(Me._Form1_UltraFormManager_Dock_Area_Left)
+        Me.Controls.Add(Me._Form1_UltraFormManager_Dock_Area_Right)
+        Me.Controls.Add(Me._Form1_UltraFormManager_Dock_Area_Top)
+        Me.Controls.Add(Me._Form1_UltraFormManager_Dock_Area_Bottom)
+        Me.Name = "SampleForm"
+        CType(Me.UltraFormManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MainPanel.ClientArea.ResumeLayout(False)
+        Me.MainPanel.ResumeLayout(False)
+        Me.PanelCenter.ClientArea.ResumeLayout(False)
+        Me.PanelCenter.ResumeLayout(False)
+        CType(Me.UltraGeographicMap1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelTop.ClientArea.ResumeLayout(False)
+        Me.PanelTop.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents UltraFormManager1 As Infragistics.Win.UltraWinForm.UltraFormManager
+    Friend WithEvents _Form1_UltraFormManager_Dock_Area_Left As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Friend WithEvents _Form1_UltraFormManager_Dock_Area_Right As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Friend WithEvents _Form1_UltraFormManager_Dock_Area_Top As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Friend WithEvents _Form1_UltraFormManager_Dock_Area_Bottom As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Friend WithEvents MainPanel As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents SplitterTop As Infragistics.Win.Misc.UltraSplitter
+    Friend WithEvents PanelTop As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents PanelCenter As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents sampleInfo As Infragistics.Extension.SampleInfoControl
+    Friend WithEvents UltraGeographicMap1 As Infragistics.Win.DataVisualization.UltraGeographicMap
+End Class

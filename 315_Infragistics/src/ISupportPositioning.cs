@@ -1,0 +1,2 @@
+using System.Collections.Generic;
+namespace Infragistics { internal interface ISupportPositioning { IEnumerable<string> Before { get; } IEnumerable<string> After { get; } string Key { get; } } }

@@ -1,0 +1,1 @@
+namespace Infragistics { internal interface ITypedSupportPropertyChangeNotifications<TItem, TProperty> { void AddListener(ITypedPropertyChangeListener<TItem, TProperty> listener, bool useWeakReference); void RemoveListener(ITypedPropertyChangeListener<TItem, TProperty> listener); } }

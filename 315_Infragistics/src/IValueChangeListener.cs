@@ -1,0 +1,1 @@
+namespace Infragistics { internal interface IValueChangeListener<TItem> { void OnValueChanged(TItem dataItem); } }
