@@ -12,6 +12,7 @@ using Infragistics.Win.UltraWinLiveTileView;
 using Infragistics.Win.UltraWinTabControl;
 using Infragistics.Win.UltraWinToolbars;
 using Infragistics.Win.UltraWinTree;
+using FavoritesTreeNode = Infragistics.Win.UltraWinTree.UltraTreeNode;
 
 namespace SamplesBrowser
 {
@@ -80,16 +81,16 @@ namespace SamplesBrowser
             //
             switch (lvtMain.ResolutionScale)
             {
-                case ResolutionScale.Percent80:
+                case ResolutionScale.Scale80Percent:
                     upbSamplePreview.Image = sample.GetPreviewImage(PreviewImageSize.Large80);
                     break;
-                case ResolutionScale.Percent100:
+                case ResolutionScale.Scale100Percent:
                     upbSamplePreview.Image = sample.GetPreviewImage(PreviewImageSize.Large100);
                     break;
-                case ResolutionScale.Percent140:
+                case ResolutionScale.Scale140Percent:
                     upbSamplePreview.Image = sample.GetPreviewImage(PreviewImageSize.Large140);
                     break;
-                case ResolutionScale.Percent180:
+                case ResolutionScale.Scale180Percent:
                     upbSamplePreview.Image = sample.GetPreviewImage(PreviewImageSize.Large180);
                     break;
                 // Any other scale leaves the image that was already shown in place.

@@ -17,7 +17,7 @@ namespace SamplesBrowser.FeatureSampleData
 				// The resource key is "ControlCategory_" plus Name, e.g. "ControlCategory_Grids".
 				// A missing or empty resource falls back to the raw Name.
 				string resName = string.Format("ControlCategory_{0}", Name);
-				string str = global::strings.ResourceManager.GetString(resName);
+				string str = global::SamplesBrowser.strings.ResourceManager.GetString(resName);
 				if (string.IsNullOrEmpty(str))
 					return Name;
 				else

@@ -5,9 +5,7 @@ using System.Drawing;
 using System.IO;
 using System.Windows.Forms;
 using System.Collections.Generic;
-using Infragistics.Application.Utilities;
 using System.Linq;
-using SamplesBrowser.Samples;
 using SamplesBrowser.FeatureSampleData;
 using Infragistics.Win;
 

@@ -1,3 +1,4 @@
+using System;
 using Infragistics.Extension.Models;
 
 namespace Infragistics.Extension

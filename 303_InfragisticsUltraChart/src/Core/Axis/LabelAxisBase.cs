@@ -2,7 +2,6 @@
 
 using System;
 
-using Infragistics.UltraChart.Core.Util;
 using Infragistics.UltraChart.Data;
 using Infragistics.UltraChart.Resources;
 using Infragistics.UltraChart.Shared.Events;

@@ -1,5 +1,6 @@
 using System;
 using Infragistics.UltraChart.Resources.Appearance;
+using Infragistics.UltraChart.Shared.Styles;
 using System.Reflection;
 using System.Collections.Generic;
 

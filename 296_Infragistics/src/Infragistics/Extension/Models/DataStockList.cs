@@ -1,0 +1,11 @@
+using System.Collections.Generic;
+
+namespace Infragistics.Extension.Models
+{
+    /// <summary>
+    /// A list of stock points, the form in which stock data is handed to the charts.
+    /// </summary>
+    public class DataStockList : List<DataStockPoint>
+    {
+    }
+}

@@ -1,0 +1,8 @@
+// Written for the browser: the first commit calls this class but does not hold it; its behaviour follows the callers.
+using Infragistics.Win;
+
+namespace SamplesBrowser.CreationFilters
+{
+	internal class SearchTextBoxCreationFilter : IUIElementCreationFilter
+	{	}
+}

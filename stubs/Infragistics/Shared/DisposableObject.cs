@@ -1,0 +1,31 @@
+// Stand-in for the vendor control library (not its code): a disposable object base with an OnDispose hook.
+using System;
+
+namespace Infragistics.Shared
+{
+	[Serializable]
+	public abstract class DisposableObject : IDisposable
+	{
+		public bool Disposed { get; private set; }
+
+		public void Dispose()
+		{
+			if (this.Disposed)
+				return;
+			this.Disposed = true;
+			this.OnDispose();
+		}
+
+		protected virtual void OnDispose()
+		{
+		}
+
+		/// <summary>True when the type's assembly carries the same public key token as this library.</summary>
+		public static bool HasSamePublicKey(Type type)
+		{
+			byte[] own = typeof(DisposableObject).Assembly.GetName().GetPublicKeyToken() ?? new byte[0];
+			byte[] other = type == null ? null : type.Assembly.GetName().GetPublicKeyToken() ?? new byte[0];
+			return other != null && System.Linq.Enumerable.SequenceEqual(own, other);
+		}
+	}
+}

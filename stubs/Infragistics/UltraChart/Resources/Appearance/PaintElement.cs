@@ -1,0 +1,13 @@
+// Stand-in for the vendor control library (not its code): how a chart surface is painted.
+using System.Drawing;
+using Infragistics.UltraChart.Shared.Styles;
+
+namespace Infragistics.UltraChart.Resources.Appearance
+{
+	public class PaintElement
+	{
+		public PaintElementType ElementType { get; set; }
+		public Color Fill { get; set; }
+		public Color Stroke { get; set; }
+	}
+}

@@ -1,0 +1,36 @@
+// Stand-in for the vendor control library (not its code): a label showing formatted text whose links raise LinkClicked; a click on it counts as a click on its link.
+using System;
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.FormattedLinkLabel
+{
+	public class UltraFormattedLinkLabel : Label
+	{
+		private object value;
+
+		public event LinkClickedEventHandler LinkClicked;
+
+		/// <summary>The formatted text; it shows as the label's Text.</summary>
+		public object Value
+		{
+			get { return this.value; }
+			set
+			{
+				this.value = value;
+				this.Text = value == null ? string.Empty : value.ToString();
+			}
+		}
+
+		/// <summary>The label's padding is a horizontal and vertical extent.</summary>
+		public new Size Padding { get; set; }
+
+		protected override void OnClick(EventArgs e)
+		{
+			base.OnClick(e);
+			LinkClickedEventHandler handler = this.LinkClicked;
+			if (handler != null)
+				handler(this, new LinkClickedEventArgs());
+		}
+	}
+}

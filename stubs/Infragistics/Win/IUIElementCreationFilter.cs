@@ -1,0 +1,7 @@
+// Stand-in for the vendor control library (not its code): a filter that customizes the elements a control creates.
+namespace Infragistics.Win
+{
+	public interface IUIElementCreationFilter
+	{
+	}
+}

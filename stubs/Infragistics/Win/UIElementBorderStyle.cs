@@ -1,0 +1,10 @@
+// Stand-in for the vendor control library (not its code): border styles of the library's elements.
+namespace Infragistics.Win
+{
+    public enum UIElementBorderStyle
+    {
+        Default,
+        None,
+        Dotted
+    }
+}

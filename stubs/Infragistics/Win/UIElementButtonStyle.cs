@@ -1,0 +1,11 @@
+// Stand-in for the vendor control library (not its code): button drawing styles.
+namespace Infragistics.Win
+{
+    public enum UIElementButtonStyle
+    {
+        Default,
+        Button3D,
+        ButtonSoft,
+        Flat
+    }
+}

@@ -1,0 +1,27 @@
+// Stand-in for the vendor control library (not its code): the component that styles a form's frame.
+using System.ComponentModel;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinForm
+{
+    public class UltraFormManager : Component, ISupportInitialize
+    {
+        public UltraFormManager()
+        {
+            FormStyleSettings = new FormStyleSettings(this);
+        }
+
+        public UltraFormManager(IContainer container) : this()
+        {
+            if (container != null)
+                container.Add(this);
+        }
+
+        public Form Form { get; set; }
+        public FormStyleSettings FormStyleSettings { get; set; }
+        public DefaultableBoolean UseOsThemes { get; set; }
+
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+}

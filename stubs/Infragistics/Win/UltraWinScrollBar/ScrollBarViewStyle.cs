@@ -1,0 +1,10 @@
+// Stand-in for the vendor control library (not its code): the look of scroll bars.
+namespace Infragistics.Win.UltraWinScrollBar
+{
+	public enum ScrollBarViewStyle
+	{
+		Default,
+		Standard,
+		Office2007,
+	}
+}
