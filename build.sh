@@ -4,7 +4,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
-slns=(Samples/CS/*.sln Samples/VB/*.sln Samples/Showcase/*.sln tests/Tests.sln)
+slns=(Samples/CS/*.sln Samples/VB/*.sln Samples/Showcase/*.sln stubs/Design/DesignExample/DesignExample.csproj tests/Tests.sln)
 for sln in "${slns[@]}"; do
   [ -f "$sln" ] || continue
   echo "== building $sln"

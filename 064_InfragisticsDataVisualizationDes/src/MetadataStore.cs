@@ -4,10 +4,10 @@ using Microsoft.VisualStudio.DesignTools.Extensibility;
 using Microsoft.VisualStudio.DesignTools.Extensibility.Metadata;
 namespace Infragistics.DataVisualizationDesign {
     internal partial class MetadataStore :     IProvideAttributeTable    {
-        private static byte _toolBoxBrowsableBehaviur_AddedByDefault;
-        private static byte _toolBoxBrowsableBehavior_CanBeAdded;
-        private static byte _toolBoxBrowsableBehaviur_Disabled;
-         internal static Type ToolboxBrowsableBehaviorType;
+        // The table getter is missing from the first commit; the shortest one returns the table of a new builder (no part adds anything to it).
+        public AttributeTable AttributeTable {
+            get { return new AttributeTableBuilder().CreateTable(); }
+        }
 #region Metadata
         /// <summary>
         /// Picks the toolbox visibility attribute. Only a Visual Studio host whose behavior enum

@@ -11,6 +11,17 @@ namespace Infragistics.Controls.SchedulesDesign
 	{
 		#region Implementation of IProvideAttributeTable
 
+		// The table getter is missing from the first commit; this is the shortest one that returns the table built below.
+		public AttributeTable AttributeTable
+		{
+			get
+			{
+				AttributeTableBuilder builder = new AttributeTableBuilder();
+				AddCustomAttributes(builder);
+				return builder.CreateTable();
+			}
+		}
+
 		/// <summary>
 		/// This method is used to build up attribute information for various classes.
 		/// If new attribute requirements need to be added, they should manipulate the AttributeTableBuilder

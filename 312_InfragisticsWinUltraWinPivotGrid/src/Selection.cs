@@ -1354,7 +1354,7 @@ namespace Infragistics.Win.UltraWinPivotGrid
         /// edits even during a no-op. finally resets it on every path. clearExisting is not used
         /// here.
         /// </summary>
-        internal void Add(string key, T value, bool clearExisting = true, bool notify = true)
+        internal void Add(string key, T value, bool clearExisting = true, bool updateSortedList = true)
         {
             try
             {
@@ -1369,7 +1369,7 @@ namespace Infragistics.Win.UltraWinPivotGrid
                 // just created it.
                 this.table.Add(key, value);
 
-                if (notify)
+                if (updateSortedList)
                     this.NotifyPropChange(this.PropId);
             }
             finally
@@ -1382,7 +1382,7 @@ namespace Infragistics.Win.UltraWinPivotGrid
         /// Unlike Add, this reads the table field without creating it, so it assumes the collection
         /// has held items before.
         /// </summary>
-        internal void Remove(string key, bool notify)
+        internal void Remove(string key, bool fireChanged)
         {
             try
             {
@@ -1395,7 +1395,7 @@ namespace Infragistics.Win.UltraWinPivotGrid
 
                 this.table.Remove(key);
 
-                if (notify)
+                if (fireChanged)
                     this.NotifyPropChange(this.PropId);
             }
             finally

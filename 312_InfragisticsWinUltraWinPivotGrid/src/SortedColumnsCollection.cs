@@ -4,9 +4,7 @@ using System.Linq;
 using Infragistics.Win.UltraWinPivotGrid.Internal;
 using Infragistics.Win.UltraWinPivotGrid.Data;
 using System.ComponentModel;
-using Infragistics.Win.UltraWinPivotGrid.UIElements;
 using Infragistics.Olap;
-using Infragistics.Win.UltraWinPivotGrid.Calculations;
 
 namespace Infragistics.Win.UltraWinPivotGrid
 {
@@ -323,10 +321,10 @@ namespace Infragistics.Win.UltraWinPivotGrid
         internal void Sort(int columnIndex, ListSortDirection? direction, bool clearExisting)
         {
             var clone = this.Clone(clearExisting);
+            clone.Remove(columnIndex);
 
             if (direction.HasValue)
             {
-                clone.Remove(columnIndex);
                 clone.Add(columnIndex, direction.Value);
             }
 

@@ -9,7 +9,6 @@ using System.Windows.Forms;
 using System.ComponentModel.Design;
 using Infragistics.Win.UltraWinRadialMenu.Internal;
 using Infragistics.Win.UltraWinRadialMenu.Shared;
-using Infragistics.Win.UltraWinRadialMenu.Internal.Designers;
 using System.Windows.Forms.Design;
 using System.Drawing.Design;
 

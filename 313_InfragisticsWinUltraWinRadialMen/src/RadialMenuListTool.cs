@@ -10,7 +10,6 @@ using System.ComponentModel.Design;
 using Infragistics.Win.UltraWinRadialMenu.Internal;
 using Infragistics.Win.UltraWinRadialMenu.Shared;
 using System.Drawing;
-using Infragistics.Win.UltraWinRadialMenu.Internal.Designers;
 using System.Windows.Forms.Design;
 using System.Drawing.Design;
 

@@ -1,4 +1,5 @@
 using System;
+using System.Linq;
 using System.Windows.Media;
 using Infragistics.Controls;
 using Infragistics.Controls.Grids;
@@ -16,22 +17,23 @@ namespace Infragistics.Controls.Grids.XamPivotGridDesign
 		/// <summary>
 		/// Indicates that a control/type is always added to the toolbox provided that it is accessible from XAML.
 		/// </summary>
-		static private byte _toolBoxBrowsableBehaviur_AddedByDefault;
+		static private byte _toolBoxBrowsableBehaviur_AddedByDefault = 0x00;
 
 		/// <summary>
 		/// Indicates that a control/type can be added to the toolbox manually and once added, it won't be shown everywhere. 
 		/// </summary>
-		static private byte _toolBoxBrowsableBehavior_CanBeAdded;
+		static private byte _toolBoxBrowsableBehavior_CanBeAdded = 0x01;
 
 		/// <summary>
 		/// Indicates that a control/type should never be shown in the toolbox.
 		/// </summary>
-		static private byte _toolBoxBrowsableBehaviur_Disabled;
+		static private byte _toolBoxBrowsableBehaviur_Disabled = 0x02;
 
 		/// <summary>
 		/// Represents ToolboxBrowsableBehavior type.
 		/// </summary>
-		internal static System.Type ToolboxBrowsableBehaviorType;
+		internal static System.Type ToolboxBrowsableBehaviorType = typeof(ToolboxBrowsableAttribute).Assembly.GetExportedTypes()
+			.FirstOrDefault(type => type.Name == "ToolboxBrowsableBehavior");
 
 		/// <summary>
 		/// A helper method that constructs a ToolboxBrowsableAttribute attribute to be passed to Metadata.AddAttributes() method.

@@ -15,6 +15,17 @@ namespace Infragistics.Controls.Charts.XamDataChartDesign
     /// </summary>
     internal partial class MetadataStore : IProvideAttributeTable
     {
+        // The table getter is missing from the first commit; this is the shortest one that returns the table built below.
+        public AttributeTable AttributeTable
+        {
+            get
+            {
+                AttributeTableBuilder builder = new AttributeTableBuilder();
+                AddCustomAttributes(builder);
+                return builder.CreateTable();
+            }
+        }
+
         void AddCustomAttributes(AttributeTableBuilder builder)
         {
             // Type and member names are plain strings, so nothing here is checked at compile time.

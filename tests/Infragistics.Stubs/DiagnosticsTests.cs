@@ -13,8 +13,22 @@ using Xunit;
 namespace Infragistics.Stubs.Tests
 {
 	// 298_Diagnostics: the exception manager's flows through its dialogs, and the report it builds.
-	public class DiagnosticsTests
+	public class DiagnosticsTests : IDisposable
 	{
+		// Initialize hooks the manager's handlers into the runner's process; take them out again
+		// so a later failure elsewhere opens no dialog.
+		public void Dispose()
+		{
+			ExceptionManager.ReportingMode = ExceptionManager.ReportingModeOptions.DisplayDialogsAutoReportUploadEnabled;
+			MethodInfo onThread = typeof(ExceptionManager).GetMethod("OnThreadException", BindingFlags.Static | BindingFlags.NonPublic);
+			MethodInfo onUnhandled = typeof(ExceptionManager).GetMethod("OnUnhandledException", BindingFlags.Static | BindingFlags.NonPublic);
+			for (int i = 0; i < 3; i++)
+			{
+				Application.ThreadException -= (ThreadExceptionEventHandler)Delegate.CreateDelegate(typeof(ThreadExceptionEventHandler), onThread);
+				AppDomain.CurrentDomain.UnhandledException -= (UnhandledExceptionEventHandler)Delegate.CreateDelegate(typeof(UnhandledExceptionEventHandler), onUnhandled);
+			}
+		}
+
 		private static void Initialize()
 		{
 			UltraLicense license = new UltraLicense(typeof(DiagnosticsTests), new UltraProductInfo { CompanyName = "Acme", UserName = "Ann", Key = "K-1" });
@@ -45,7 +59,9 @@ namespace Infragistics.Stubs.Tests
 					{
 						if (form.Visible && steps[next].Key(form))
 						{
-							steps[next++].Value(form);
+							// Run after the tick returns: a step that opens a modal dialog would hold the timer.
+							Action<Form> act = steps[next++].Value;
+							form.BeginInvoke(act, form);
 							return;
 						}
 					}
@@ -200,14 +216,12 @@ namespace Infragistics.Stubs.Tests
 		}
 
 		[Fact]
-		public void DiagnosticsSupport_ValidatesItsLicenceAndJoinsTheContainer()
+		public void DiagnosticsSupport_IsRefusedWithoutALicence()
 		{
 			Container container = new Container();
 
-			DiagnosticsSupport support = new DiagnosticsSupport(container);
-
-			Assert.Contains(support, container.Components.Cast<IComponent>());
-			Assert.NotNull(((IUltraLicensedComponent)support).License);
+			Assert.Throws<LicenseException>(() => new DiagnosticsSupport(container));
+			Assert.Empty(container.Components);
 			container.Dispose();
 		}
 	}

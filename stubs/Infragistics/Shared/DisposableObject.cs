@@ -27,5 +27,19 @@ namespace Infragistics.Shared
 			byte[] other = type == null ? null : type.Assembly.GetName().GetPublicKeyToken() ?? new byte[0];
 			return other != null && System.Linq.Enumerable.SequenceEqual(own, other);
 		}
+
+		/// <summary>True when the assembly carries the same public key token as this library.</summary>
+		public static bool HasSamePublicKey(System.Reflection.Assembly assembly)
+		{
+			return assembly != null && HasSamePublicKey(assembly.GetName());
+		}
+
+		/// <summary>True when the assembly name carries the same public key token as this library.</summary>
+		public static bool HasSamePublicKey(System.Reflection.AssemblyName assemblyName)
+		{
+			byte[] own = typeof(DisposableObject).Assembly.GetName().GetPublicKeyToken() ?? new byte[0];
+			byte[] other = assemblyName == null ? null : assemblyName.GetPublicKeyToken() ?? new byte[0];
+			return other != null && System.Linq.Enumerable.SequenceEqual(own, other);
+		}
 	}
 }

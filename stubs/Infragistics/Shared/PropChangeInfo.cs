@@ -12,6 +12,10 @@ namespace Infragistics.Shared
 			this.Trigger = trigger;
 		}
 
+		public PropChangeInfo(object source, Enum propId) : this(source, propId, null)
+		{
+		}
+
 		public object Source { get; private set; }
 		public Enum PropId { get; private set; }
 		public PropChangeInfo Trigger { get; private set; }

@@ -7,7 +7,23 @@ namespace Infragistics.Shared
 	[Serializable]
 	public abstract class SubObjectBase : DisposableObject
 	{
-		public object Tag { get; set; }
+		protected object tagValue;
+		private SubObjectPropChangeEventHandler subObjectPropChangeHandler;
+
+		public object Tag
+		{
+			get { return this.tagValue; }
+			set { this.tagValue = value; }
+		}
+
+		/// <summary>Raised with each change notice of this object (listeners are usually its owner).</summary>
+		public event SubObjectPropChangeEventHandler SubObjectPropChanged;
+
+		/// <summary>A handler that passes a sub-object's notices to OnSubObjectPropChanged.</summary>
+		protected SubObjectPropChangeEventHandler SubObjectPropChangeHandler
+		{
+			get { return this.subObjectPropChangeHandler ?? (this.subObjectPropChangeHandler = this.OnSubObjectPropChanged); }
+		}
 
 		public void RaisePropChange(PropChangeInfo propChange)
 		{
@@ -26,6 +42,8 @@ namespace Infragistics.Shared
 
 		protected virtual void OnObjectPropChanged(PropChangeInfo propChange)
 		{
+			if (this.SubObjectPropChanged != null)
+				this.SubObjectPropChanged(propChange);
 		}
 
 		protected virtual void OnSubObjectPropChanged(PropChangeInfo propChange)

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): the licence provider of the licensed components; grants a trial licence.
+// Stand-in for the vendor control library (not its code): the licence provider of the licensed components; it holds no licences, so it always refuses.
 using System;
 using System.ComponentModel;
 
@@ -8,7 +8,9 @@ namespace Infragistics.Shared
 	{
 		public override License GetLicense(LicenseContext context, Type type, object instance, bool allowExceptions)
 		{
-			return new UltraLicense(type, new UltraProductInfo { Status = "Trial" });
+			if (allowExceptions)
+				throw new LicenseException(type, instance);
+			return null;
 		}
 	}
 }

@@ -8,7 +8,7 @@ namespace Infragistics.Win
         public Color BackColor { get; set; }
         public Color BorderColor { get; set; }
         public Alpha BorderAlpha { get; set; }
-        public Image Image { get; set; }
+        public object Image { get; set; }
         public Image ImageBackground { get; set; }
         public Image ImageBackgroundDisabled { get; set; }
         public Color BackColor2 { get; set; }
@@ -18,5 +18,26 @@ namespace Infragistics.Win
         public VAlign TextVAlign { get; set; }
         public string TextVAlignAsString { get; set; }
         public FontData FontData { get; } = new FontData();
+        public GradientAlignment BackGradientAlignment { get; set; }
+        public ImageBackgroundStyle ImageBackgroundStyle { get; set; }
+        public TextTrimming TextTrimming { get; set; }
+        public string TextHAlignAsString { get; set; }
+        public HAlign ImageHAlign { get; set; }
+        public VAlign ImageVAlign { get; set; }
+
+        /// <summary>Copies into the data what this appearance sets and the data lacks (see AppearanceData.Merge).</summary>
+        public void MergeData(ref AppearanceData appData, ref AppearancePropFlags requestedProps)
+        {
+            AppearanceData.Merge(ref appData, this, ref requestedProps);
+        }
+
+        /// <summary>Whether this appearance sets any of the asked colours or image alignments.</summary>
+        public bool HavePropertiesBeenSet(AppearancePropFlags props)
+        {
+            return ((props & AppearancePropFlags.BackColor) != 0 && !this.BackColor.IsEmpty)
+                || ((props & AppearancePropFlags.ForeColor) != 0 && !this.ForeColor.IsEmpty)
+                || ((props & AppearancePropFlags.ImageHAlign) != 0 && this.ImageHAlign != HAlign.Default)
+                || ((props & AppearancePropFlags.ImageVAlign) != 0 && this.ImageVAlign != VAlign.Default);
+        }
     }
 }

@@ -6,5 +6,19 @@ namespace Infragistics.Win
 		public string Name { get; set; }
 		public float SizeInPoints { get; set; }
 		public string BoldAsString { get; set; }
+		public DefaultableBoolean Bold { get; set; }
+		public DefaultableBoolean Italic { get; set; }
+		public DefaultableBoolean Underline { get; set; }
+
+		/// <summary>Whether the font has this font data applied to the base font (name, size, bold).</summary>
+		public bool IsSameFont(System.Drawing.Font baseFont, System.Drawing.Font font)
+		{
+			if (font == null || baseFont == null)
+				return false;
+			string name = string.IsNullOrEmpty(this.Name) ? baseFont.Name : this.Name;
+			float size = this.SizeInPoints > 0 ? this.SizeInPoints : baseFont.SizeInPoints;
+			bool bold = this.Bold == DefaultableBoolean.True || (this.Bold != DefaultableBoolean.False && baseFont.Bold);
+			return font.Name == name && font.SizeInPoints == size && font.Bold == bold;
+		}
 	}
 }

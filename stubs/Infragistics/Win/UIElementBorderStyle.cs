@@ -5,6 +5,18 @@ namespace Infragistics.Win
     {
         Default,
         None,
-        Dotted
+        Dotted,
+        Solid,
+        RaisedSoft,
+        Raised,
+        Dashed,
+        Etched,
+        Inset,
+        InsetSoft,
+        Rounded1,
+        Rounded1Etched,
+        Rounded4,
+        Rounded4Thick,
+        TwoColor,
     }
 }

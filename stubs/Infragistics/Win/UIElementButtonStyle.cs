@@ -6,6 +6,9 @@ namespace Infragistics.Win
         Default,
         Button3D,
         ButtonSoft,
-        Flat
+        Flat,
+        FlatBorderless,
+        XPThemedHeader,
+        Windows7Header,
     }
 }

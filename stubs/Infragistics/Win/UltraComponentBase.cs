@@ -5,5 +5,13 @@ namespace Infragistics.Win
 {
 	public abstract class UltraComponentBase : Component
 	{
+		/// <summary>A plain stand-in: property changes are not passed on to anyone.</summary>
+		protected void NotifyPropChange(System.Enum propId)
+		{
+		}
+
+		protected void NotifyPropChange(System.Enum propId, Infragistics.Shared.PropChangeInfo trigger)
+		{
+		}
 	}
 }

@@ -32,5 +32,8 @@ namespace Infragistics.Win.FormattedLinkLabel
 			if (handler != null)
 				handler(this, new LinkClickedEventArgs());
 		}
+		public Appearance Appearance { get; set; } = new Appearance();
+		public Appearance LinkAppearance { get; set; } = new Appearance();
+		public Appearance VisitedLinkAppearance { get; set; } = new Appearance();
 	}
 }

@@ -12,5 +12,7 @@ namespace Infragistics.Win.Misc
         public bool UseAppStyling { get; set; } = true;
         public DefaultableBoolean UseHotTracking { get; set; }
         public DefaultableBoolean UseOsThemes { get; set; }
+        public Appearance PressedAppearance { get; set; } = new Appearance();
+        public bool ShowOutline { get; set; } = true;
     }
 }

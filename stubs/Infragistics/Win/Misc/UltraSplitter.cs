@@ -6,7 +6,35 @@ namespace Infragistics.Win.Misc
     public class UltraSplitter : Splitter
     {
         public int RestoreExtent { get; set; }
+        public Appearance Appearance { get; set; } = new Appearance();
         public Appearance ButtonAppearance { get; set; } = new Appearance();
         public Appearance CollapsedButtonAppearance { get; set; } = new Appearance();
+        public new UIElementBorderStyle BorderStyle { get; set; }
+        public CollapseUIType CollapseUIType { get; set; }
+        public DefaultableBoolean UseOsThemes { get; set; }
+        /// <summary>Collapsing hides the control the splitter sizes; expanding shows it again.</summary>
+        public bool Collapsed
+        {
+            get { return this.collapsed; }
+            set
+            {
+                this.collapsed = value;
+                Control sized = this.SizedControl();
+                if (sized != null)
+                    sized.Visible = !value;
+            }
+        }
+        private bool collapsed;
+        // The control docked on the splitter's side just before it in the parent, as Splitter sizes it.
+        private Control SizedControl()
+        {
+            if (this.Parent == null)
+                return null;
+            int index = this.Parent.Controls.GetChildIndex(this);
+            for (int i = index + 1; i < this.Parent.Controls.Count; i++)
+                if (this.Parent.Controls[i].Dock == this.Dock)
+                    return this.Parent.Controls[i];
+            return null;
+        }
     }
 }

@@ -10,6 +10,20 @@ namespace Infragistics.Win.UltraWinLiveTileView
 		{
 		}
 
+		internal IMultiResolutionTileImageSetOwner Owner { get; set; }
+
+		/// <summary>Takes the images of each scale from <paramref name="source"/> and the given owner.</summary>
+		internal void InitializeFrom(MultiResolutionTileImageSet source, IMultiResolutionTileImageSetOwner owner)
+		{
+			this.Owner = owner;
+			if (source == null)
+				return;
+			this.Scale80Percent = source.Scale80Percent;
+			this.Scale100Percent = source.Scale100Percent;
+			this.Scale140Percent = source.Scale140Percent;
+			this.Scale180Percent = source.Scale180Percent;
+		}
+
 		protected override TileImage Create(ResolutionScale resolutionScale)
 		{
 			return new TileImage();

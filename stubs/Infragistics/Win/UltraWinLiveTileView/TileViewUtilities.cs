@@ -20,6 +20,12 @@ namespace Infragistics.Win.UltraWinLiveTileView
 		{
 		}
 
+		/// <summary>The name of a tile template (the stand-in keeps the library's template name).</summary>
+		internal static string GetWindowsName(Internal.TileTemplateLarge template)
+		{
+			return template.ToString();
+		}
+
 		internal static void VerifyCultureName(string cultureName)
 		{
 			System.Globalization.CultureInfo.GetCultureInfo(cultureName);

@@ -6,5 +6,7 @@ namespace Infragistics.Win.UltraWinScrollBar
 		Default,
 		Standard,
 		Office2007,
+		Office2013,
+
 	}
 }

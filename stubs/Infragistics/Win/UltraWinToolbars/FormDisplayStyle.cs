@@ -6,6 +6,7 @@ namespace Infragistics.Win.UltraWinToolbars
         Default,
         StandardWithRibbon,
         ToolbarsOnly,
-        Caption
+        Caption,
+        StandardMdiChildrenNonMaximized,
     }
 }

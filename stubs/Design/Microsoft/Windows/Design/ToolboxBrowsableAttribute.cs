@@ -1,0 +1,18 @@
+// Stand-in for the Visual Studio designer extensibility API (not its code): (older designer API) whether a type shows in the designer's toolbox.
+using System;
+namespace Microsoft.Windows.Design
+{
+    [AttributeUsage(AttributeTargets.Class, AllowMultiple = false)]
+    public sealed class ToolboxBrowsableAttribute : Attribute
+    {
+        public static readonly ToolboxBrowsableAttribute Yes = new ToolboxBrowsableAttribute(true);
+        public static readonly ToolboxBrowsableAttribute No = new ToolboxBrowsableAttribute(false);
+
+        public ToolboxBrowsableAttribute(bool browsable)
+        {
+            this.Browsable = browsable;
+        }
+
+        public bool Browsable { get; private set; }
+    }
+}

@@ -1,0 +1,25 @@
+// Stand-in for the vendor control library (not its code): a worksheet row of cells.
+namespace Infragistics.Documents.Excel
+{
+	public class WorksheetRow
+	{
+		private readonly WorksheetCellCollection cells = new WorksheetCellCollection();
+
+		internal WorksheetRow(int index)
+		{
+			this.Index = index;
+		}
+
+		public int Index { get; private set; }
+
+		public WorksheetCellCollection Cells
+		{
+			get { return this.cells; }
+		}
+
+		public void SetCellValue(int columnIndex, object value)
+		{
+			this.Cells[columnIndex].Value = value;
+		}
+	}
+}

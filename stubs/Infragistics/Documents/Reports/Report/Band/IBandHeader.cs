@@ -1,0 +1,11 @@
+// Stand-in for the vendor control library (not its code): the header of a report band.
+namespace Infragistics.Documents.Reports.Report.Band
+{
+	public interface IBandHeader
+	{
+		/// <summary>Shown again at the top of each page.</summary>
+		bool Repeat { get; set; }
+
+		Tree.ITree AddTree();
+	}
+}

@@ -1,0 +1,15 @@
+// Stand-in for the vendor control library (not its code): a cell of a report grid.
+namespace Infragistics.Documents.Reports.Report.Grid
+{
+	internal class GridCellElement : ReportElement, IGridCell
+	{
+		public int ColSpan { get; set; } = 1;
+		public int RowSpan { get; set; } = 1;
+		public ContentAlignment Alignment { get; set; }
+
+		IGridRow IGridCell.Parent
+		{
+			get { return (IGridRow)this.Parent; }
+		}
+	}
+}

@@ -1,0 +1,14 @@
+// Stand-in for the vendor control library (not its code): a report grid: columns and rows of cells that can span several.
+namespace Infragistics.Documents.Reports.Report.Grid
+{
+	public interface IGrid
+	{
+		Width Width { get; set; }
+		Height Height { get; set; }
+		Background Background { get; set; }
+		Borders Borders { get; set; }
+
+		IGridColumn AddColumn();
+		IGridRow AddRow();
+	}
+}

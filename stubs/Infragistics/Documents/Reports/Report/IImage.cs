@@ -1,0 +1,9 @@
+// Stand-in for the vendor control library (not its code): an image placed in a report.
+namespace Infragistics.Documents.Reports.Report
+{
+	public interface IImage
+	{
+		/// <summary>The colour (#RRGGBB) shown as transparent.</summary>
+		void SetTransparentColor(string color);
+	}
+}

@@ -1,0 +1,10 @@
+// Stand-in for the vendor control library (not its code): the content of a tree node.
+namespace Infragistics.Documents.Reports.Report.Tree
+{
+	public interface INodeCaption
+	{
+		Paddings Paddings { get; set; }
+
+		Table.ITable AddTable();
+	}
+}

@@ -1,0 +1,8 @@
+// Stand-in for the vendor control library (not its code): the settings of a Word paragraph.
+namespace Infragistics.Documents.Word
+{
+	public class ParagraphProperties
+	{
+		public ParagraphAlignment? Alignment { get; set; }
+	}
+}

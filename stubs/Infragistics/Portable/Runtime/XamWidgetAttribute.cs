@@ -1,0 +1,9 @@
+// Stand-in for the vendor control library (not its code): marks a type that is part of the XAML widget surface.
+using System;
+namespace Infragistics.Portable.Runtime
+{
+    [AttributeUsage(AttributeTargets.All, AllowMultiple = false)]
+    public sealed class XamWidgetAttribute : Attribute
+    {
+    }
+}

@@ -1,0 +1,8 @@
+// Stand-in for the vendor control library (not its code): how an image's colors are rendered.
+namespace Infragistics.Win
+{
+	public enum ColorRenderMode
+	{
+		Color,
+	}
+}

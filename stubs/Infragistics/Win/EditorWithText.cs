@@ -1,0 +1,7 @@
+// Stand-in for the vendor control library (not its code): an editor showing a value as text.
+namespace Infragistics.Win
+{
+	public class EditorWithText : EmbeddableEditorBase
+	{
+	}
+}

@@ -1,0 +1,9 @@
+// Stand-in for the vendor control library (not its code): the look of an embeddable editor's element.
+namespace Infragistics.Win
+{
+	public enum EmbeddableElementDisplayStyle
+	{
+		Default,
+		VisualStudio2005,
+	}
+}

@@ -1,0 +1,8 @@
+// Stand-in for the vendor control library (not its code): where a layout item sits in its cell.
+namespace Infragistics.Win.Layout
+{
+	public enum AnchorType
+	{
+		Center,
+	}
+}

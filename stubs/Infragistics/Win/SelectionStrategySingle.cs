@@ -1,0 +1,13 @@
+// Stand-in for the vendor control library (not its code): the selection strategy that allows one item at a time.
+namespace Infragistics.Win
+{
+	public class SelectionStrategySingle : SelectionStrategyBase
+	{
+		public SelectionStrategySingle(ISelectionManager manager)
+		{
+			this.Manager = manager;
+		}
+
+		public ISelectionManager Manager { get; private set; }
+	}
+}

@@ -1,0 +1,269 @@
+// Stand-in for the vendor control library (not its code): an element of the tree of drawn elements of a control.
+using System;
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace Infragistics.Win
+{
+	public class UIElement
+	{
+		protected UIElementsCollection childElementsCollection;
+		private UIElement parent;
+		private Rectangle rect;
+		private bool childElementsDirty = true;
+
+		protected UIElement(UIElement parent)
+		{
+			this.parent = parent;
+		}
+
+		public UIElement Parent
+		{
+			get { return this.parent; }
+		}
+
+		protected void SetParent(UIElement parent)
+		{
+			this.parent = parent;
+		}
+
+		/// <summary>Created on first use; an element sets the field to null to rebuild its children.</summary>
+		public UIElementsCollection ChildElements
+		{
+			get
+			{
+				if (this.childElementsCollection == null)
+					this.childElementsCollection = new UIElementsCollection();
+				return this.childElementsCollection;
+			}
+		}
+
+		/// <summary>A new rectangle marks the children for layout again.</summary>
+		public Rectangle Rect
+		{
+			get { return this.rect; }
+			set
+			{
+				if (this.rect == value)
+					return;
+				this.rect = value;
+				this.childElementsDirty = true;
+			}
+		}
+
+		/// <summary>The rectangle less the widths of the element's border on its border sides.</summary>
+		public Rectangle RectInsideBorders
+		{
+			get
+			{
+				UIElementBorderWidths widths = this.GetBorderWidths(this.BorderStyle, this.BorderSides);
+				return new Rectangle(this.rect.X + widths.Left, this.rect.Y + widths.Top,
+					Math.Max(0, this.rect.Width - widths.Left - widths.Right),
+					Math.Max(0, this.rect.Height - widths.Top - widths.Bottom));
+			}
+		}
+
+		public virtual UIElementBorderStyle BorderStyle
+		{
+			get { return UIElementBorderStyle.None; }
+		}
+
+		public virtual Border3DSide BorderSides
+		{
+			get { return Border3DSide.All; }
+		}
+
+		public UIElementBorderWidths GetBorderWidths(UIElementBorderStyle borderStyle, Border3DSide sides)
+		{
+			UIElementBorderWidths all = DrawUtility.CalculateBorderWidths(borderStyle);
+			return new UIElementBorderWidths(
+				(sides & Border3DSide.Left) != 0 ? all.Left : 0,
+				(sides & Border3DSide.Top) != 0 ? all.Top : 0,
+				(sides & Border3DSide.Right) != 0 ? all.Right : 0,
+				(sides & Border3DSide.Bottom) != 0 ? all.Bottom : 0);
+		}
+
+		/// <summary>The control of the element at the top of the parent chain.</summary>
+		public virtual Control Control
+		{
+			get { return this.parent != null ? this.parent.Control : null; }
+		}
+
+		public ControlUIElementBase ControlElement
+		{
+			get
+			{
+				UIElement element = this;
+				while (element.parent != null)
+					element = element.parent;
+				return element as ControlUIElementBase;
+			}
+		}
+
+		public object PrimaryContext { get; set; }
+
+		public object GetContext()
+		{
+			return this.PrimaryContext;
+		}
+
+		/// <summary>The first context of the type on this element, then (when asked) on its parents.</summary>
+		public object GetContext(Type type, bool checkParentElementContexts)
+		{
+			for (UIElement element = this; element != null; element = checkParentElementContexts ? element.parent : null)
+			{
+				if (type.IsInstanceOfType(element.PrimaryContext))
+					return element.PrimaryContext;
+			}
+			return null;
+		}
+
+		public UIElement GetAncestor(Type type)
+		{
+			for (UIElement element = this.parent; element != null; element = element.parent)
+			{
+				if (type.IsInstanceOfType(element))
+					return element;
+			}
+			return null;
+		}
+
+		public UIElement GetDescendant(Type type)
+		{
+			return this.GetDescendant(type, null);
+		}
+
+		/// <summary>The first element of the type below this one (laying out children on the way); with a context, only one whose context it is.</summary>
+		public UIElement GetDescendant(Type type, object context)
+		{
+			this.VerifyChildElements();
+			foreach (UIElement child in this.ChildElements)
+			{
+				if (type.IsInstanceOfType(child) && (context == null || child.PrimaryContext == context))
+					return child;
+				UIElement found = child.GetDescendant(type, context);
+				if (found != null)
+					return found;
+			}
+			return null;
+		}
+
+		/// <summary>The deepest element under the point, the last added child first.</summary>
+		public UIElement ElementFromPoint(Point point)
+		{
+			if (!this.rect.Contains(point))
+				return null;
+			this.VerifyChildElements();
+			for (int i = this.ChildElements.Count - 1; i >= 0; i--)
+			{
+				UIElement found = this.ChildElements[i].ElementFromPoint(point);
+				if (found != null)
+					return found;
+			}
+			return this;
+		}
+
+		public void DirtyChildElements()
+		{
+			this.DirtyChildElements(true);
+		}
+
+		public void DirtyChildElements(bool invalidate)
+		{
+			this.childElementsDirty = true;
+			Control control = this.Control;
+			if (invalidate && control != null)
+				control.Invalidate(this.rect);
+		}
+
+		public void VerifyChildElements()
+		{
+			this.VerifyChildElements(false);
+		}
+
+		/// <summary>Lays out the children when they were marked for it (with recursive, their children too).</summary>
+		public void VerifyChildElements(bool recursive)
+		{
+			if (this.childElementsDirty)
+			{
+				this.childElementsDirty = false;
+				this.PositionChildElements();
+			}
+			if (recursive)
+				foreach (UIElement child in this.ChildElements)
+					child.VerifyChildElements(true);
+		}
+
+		/// <summary>Takes the first element of exactly the type out of the list (for reuse).</summary>
+		public static UIElement ExtractExistingElement(UIElementsCollection elements, Type type, bool removeFromCollection)
+		{
+			if (elements == null)
+				return null;
+			for (int i = 0; i < elements.Count; i++)
+			{
+				UIElement element = elements[i];
+				if (element != null && element.GetType() == type)
+				{
+					if (removeFromCollection)
+						elements.RemoveAt(i);
+					return element;
+				}
+			}
+			return null;
+		}
+
+		public bool Disposed { get; private set; }
+
+		public void Dispose()
+		{
+			this.Disposed = true;
+		}
+
+		public virtual RightToLeft RightToLeft
+		{
+			get { return this.parent != null ? this.parent.RightToLeft : RightToLeft.No; }
+		}
+
+		public bool RightToLeftResolved
+		{
+			get { return this.RightToLeft == RightToLeft.Yes; }
+		}
+
+		public virtual Infragistics.Win.AppStyling.UIRole UIRole
+		{
+			get { return null; }
+		}
+
+		public virtual ISelectableItem SelectableItem
+		{
+			get { return null; }
+		}
+
+		/// <summary>No touch mode in the stand-in: the size is kept.</summary>
+		protected Size AdjustForTouchMode(Size size)
+		{
+			return size;
+		}
+
+		protected virtual bool ClipChildren
+		{
+			get { return false; }
+		}
+
+		protected virtual void InitAppearance(ref AppearanceData appearance, ref AppearancePropFlags requestedProps)
+		{
+		}
+
+		protected virtual void PositionChildElements()
+		{
+		}
+
+		protected virtual void DrawBackColor(ref UIElementDrawParams drawParams)
+		{
+		}
+
+		protected virtual void DrawImageBackground(ref UIElementDrawParams drawParams)
+		{
+		}
+	}
+}

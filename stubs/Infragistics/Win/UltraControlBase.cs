@@ -1,0 +1,28 @@
+// Stand-in for the vendor control library (not its code): the base class of the library's controls.
+using System.Windows.Forms;
+
+namespace Infragistics.Win
+{
+	public abstract class UltraControlBase : Control
+	{
+		// Tells the control that the DPI it is shown at has changed; the control repaints.
+		public virtual void NotifyDpiChanged()
+		{
+			this.Invalidate();
+		}
+
+		/// <summary>The element that covers the control (none in this base).</summary>
+		protected virtual ControlUIElementBase ControlUIElement
+		{
+			get { return null; }
+		}
+
+		protected virtual void OnMouseEnterElement(UIElementEventArgs e)
+		{
+		}
+
+		protected virtual void OnMouseLeaveElement(UIElementEventArgs e)
+		{
+		}
+	}
+}

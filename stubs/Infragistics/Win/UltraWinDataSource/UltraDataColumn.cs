@@ -1,0 +1,27 @@
+// Stand-in for the vendor control library (not its code): a column of a data source band.
+using System;
+
+namespace Infragistics.Win.UltraWinDataSource
+{
+	public class UltraDataColumn
+	{
+		internal UltraDataColumn(UltraDataBand band, string key, Type dataType)
+		{
+			this.Band = band;
+			this.Key = key;
+			this.DataType = dataType;
+		}
+
+		public UltraDataBand Band { get; private set; }
+
+		public string Key { get; set; }
+
+		public Type DataType { get; set; }
+
+		/// <summary>The column's position in its band.</summary>
+		public int Index
+		{
+			get { return this.Band.Columns.IndexOf(this); }
+		}
+	}
+}

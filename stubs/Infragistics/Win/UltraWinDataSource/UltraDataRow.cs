@@ -1,0 +1,71 @@
+// Stand-in for the vendor control library (not its code): a row of a data source band: a cell value never set is asked for through CellDataRequested; child rows per child band.
+using System;
+using System.Collections.Generic;
+
+namespace Infragistics.Win.UltraWinDataSource
+{
+	public class UltraDataRow
+	{
+		private readonly Dictionary<string, object> values = new Dictionary<string, object>();
+		private readonly Dictionary<string, UltraDataRowsCollection> childRows = new Dictionary<string, UltraDataRowsCollection>();
+
+		internal UltraDataRow(UltraDataRowsCollection parentCollection)
+		{
+			this.ParentCollection = parentCollection;
+		}
+
+		public UltraDataRowsCollection ParentCollection { get; private set; }
+
+		public UltraDataBand Band
+		{
+			get { return this.ParentCollection.Band; }
+		}
+
+		public UltraDataRow ParentRow
+		{
+			get { return this.ParentCollection.ParentRow; }
+		}
+
+		/// <summary>The row's position in its collection.</summary>
+		public int Index
+		{
+			get { return this.ParentCollection.IndexOf(this); }
+		}
+
+		public object Tag { get; set; }
+
+		/// <summary>A set value, else the value the CellDataRequested handler gives (DBNull when none).</summary>
+		public object this[string columnKey]
+		{
+			get { return this.GetCellValue(this.Band.Columns[columnKey]); }
+			set { this.values[columnKey] = value; }
+		}
+
+		public object this[UltraDataColumn column]
+		{
+			get { return this.GetCellValue(column); }
+			set { this.values[column.Key] = value; }
+		}
+
+		/// <summary>The rows of the given child band under this row.</summary>
+		public UltraDataRowsCollection GetChildRows(string childBandKey)
+		{
+			UltraDataRowsCollection rows;
+			if (!this.childRows.TryGetValue(childBandKey, out rows))
+			{
+				rows = new UltraDataRowsCollection(this.Band.ChildBands[childBandKey], this);
+				this.childRows.Add(childBandKey, rows);
+			}
+			return rows;
+		}
+
+		private object GetCellValue(UltraDataColumn column)
+		{
+			object value;
+			if (this.values.TryGetValue(column.Key, out value))
+				return value;
+			value = this.Band.DataSource.OnCellDataRequested(this, column);
+			return value ?? DBNull.Value;
+		}
+	}
+}

@@ -1,0 +1,129 @@
+// Stand-in for the vendor control library (not its code): the rows of one data source band under one parent row; a bindable list whose fields are the band's columns and child bands.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+
+namespace Infragistics.Win.UltraWinDataSource
+{
+	public class UltraDataRowsCollection : IBindingList, ITypedList, IEnumerable<UltraDataRow>
+	{
+		private readonly List<UltraDataRow> rows = new List<UltraDataRow>();
+		private ListChangedEventHandler listChanged;
+
+		internal UltraDataRowsCollection(UltraDataBand band, UltraDataRow parentRow)
+		{
+			this.Band = band;
+			this.ParentRow = parentRow;
+		}
+
+		public UltraDataBand Band { get; private set; }
+
+		public UltraDataRow ParentRow { get; private set; }
+
+		public int Count
+		{
+			get { return this.rows.Count; }
+		}
+
+		public UltraDataRow this[int index]
+		{
+			get { return this.rows[index]; }
+		}
+
+		public void SetCount(int count)
+		{
+			this.SetCount(count, false);
+		}
+
+		/// <summary>
+		/// Adds rows up to or removes rows down to count (kept rows stay as they are); each new row
+		/// raises InitializeDataRow once all new rows exist. With notifyBoundControls bound lists
+		/// get a reset when the count changed.
+		/// </summary>
+		public void SetCount(int count, bool notifyBoundControls)
+		{
+			int oldCount = this.rows.Count;
+			if (count < oldCount)
+				this.rows.RemoveRange(count, oldCount - count);
+			for (int i = oldCount; i < count; i++)
+				this.rows.Add(new UltraDataRow(this));
+			for (int i = oldCount; i < count; i++)
+				this.Band.DataSource.OnInitializeDataRow(this.rows[i]);
+			if (notifyBoundControls && count != oldCount && this.listChanged != null)
+				this.listChanged(this, new ListChangedEventArgs(ListChangedType.Reset, -1));
+		}
+
+		internal int IndexOf(UltraDataRow row)
+		{
+			return this.rows.IndexOf(row);
+		}
+
+		public IEnumerator<UltraDataRow> GetEnumerator()
+		{
+			return this.rows.GetEnumerator();
+		}
+
+		IEnumerator IEnumerable.GetEnumerator()
+		{
+			return this.GetEnumerator();
+		}
+
+		// ITypedList: the fields of a row are the band's columns, then one list per child band.
+		PropertyDescriptorCollection ITypedList.GetItemProperties(PropertyDescriptor[] listAccessors)
+		{
+			UltraDataBand band = this.Band;
+			if (listAccessors != null)
+				foreach (PropertyDescriptor accessor in listAccessors)
+					band = band.ChildBands[accessor.Name];
+			List<PropertyDescriptor> properties = new List<PropertyDescriptor>();
+			foreach (UltraDataColumn column in band.Columns)
+				properties.Add(new UltraDataColumnPropertyDescriptor(column));
+			foreach (UltraDataBand child in band.ChildBands)
+				properties.Add(new UltraDataBandPropertyDescriptor(child));
+			return new PropertyDescriptorCollection(properties.ToArray());
+		}
+
+		string ITypedList.GetListName(PropertyDescriptor[] listAccessors)
+		{
+			return this.Band.Key;
+		}
+
+		// IBindingList / IList: a read-only list; rows come and go through SetCount.
+		event ListChangedEventHandler IBindingList.ListChanged
+		{
+			add { this.listChanged += value; }
+			remove { this.listChanged -= value; }
+		}
+
+		bool IBindingList.AllowNew { get { return false; } }
+		bool IBindingList.AllowEdit { get { return true; } }
+		bool IBindingList.AllowRemove { get { return false; } }
+		bool IBindingList.SupportsChangeNotification { get { return true; } }
+		bool IBindingList.SupportsSearching { get { return false; } }
+		bool IBindingList.SupportsSorting { get { return false; } }
+		bool IBindingList.IsSorted { get { return false; } }
+		PropertyDescriptor IBindingList.SortProperty { get { return null; } }
+		ListSortDirection IBindingList.SortDirection { get { return ListSortDirection.Ascending; } }
+		object IBindingList.AddNew() { throw new NotSupportedException(); }
+		void IBindingList.AddIndex(PropertyDescriptor property) { }
+		void IBindingList.ApplySort(PropertyDescriptor property, ListSortDirection direction) { throw new NotSupportedException(); }
+		int IBindingList.Find(PropertyDescriptor property, object key) { throw new NotSupportedException(); }
+		void IBindingList.RemoveIndex(PropertyDescriptor property) { }
+		void IBindingList.RemoveSort() { throw new NotSupportedException(); }
+
+		bool IList.IsFixedSize { get { return true; } }
+		bool IList.IsReadOnly { get { return true; } }
+		object IList.this[int index] { get { return this.rows[index]; } set { throw new NotSupportedException(); } }
+		int IList.Add(object value) { throw new NotSupportedException(); }
+		void IList.Clear() { throw new NotSupportedException(); }
+		bool IList.Contains(object value) { return this.rows.Contains(value as UltraDataRow); }
+		int IList.IndexOf(object value) { return this.rows.IndexOf(value as UltraDataRow); }
+		void IList.Insert(int index, object value) { throw new NotSupportedException(); }
+		void IList.Remove(object value) { throw new NotSupportedException(); }
+		void IList.RemoveAt(int index) { throw new NotSupportedException(); }
+		bool ICollection.IsSynchronized { get { return false; } }
+		object ICollection.SyncRoot { get { return this; } }
+		void ICollection.CopyTo(Array array, int index) { ((ICollection)this.rows).CopyTo(array, index); }
+	}
+}

@@ -1,0 +1,79 @@
+// Stand-in for the vendor control library (not its code): an in-memory data source of bands, columns and rows that asks its owner for cell values and row setup through events.
+using System.Collections;
+using System.ComponentModel;
+
+namespace Infragistics.Win.UltraWinDataSource
+{
+	public class UltraDataSource : Component, IListSource, ISupportInitialize
+	{
+		private readonly UltraDataBand band;
+
+		public UltraDataSource()
+		{
+			this.band = new UltraDataBand(this, null, string.Empty);
+		}
+
+		public UltraDataSource(IContainer container)
+			: this()
+		{
+			if (container != null)
+				container.Add(this);
+		}
+
+		/// <summary>Raised when a cell value that was never set is read; the handler supplies it in Data.</summary>
+		public event CellDataRequestedEventHandler CellDataRequested;
+
+		/// <summary>Raised once for each row a SetCount creates, after all of that collection's rows exist.</summary>
+		public event InitializeDataRowEventHandler InitializeDataRow;
+
+		/// <summary>The top band.</summary>
+		public UltraDataBand Band
+		{
+			get { return this.band; }
+		}
+
+		/// <summary>The rows of the top band.</summary>
+		public UltraDataRowsCollection Rows
+		{
+			get { return this.band.RootRows; }
+		}
+
+		/// <summary>Finds a band anywhere in the hierarchy by its key, or null.</summary>
+		public UltraDataBand GetBandByKey(string key)
+		{
+			return this.band.FindBand(key);
+		}
+
+		public void BeginInit()
+		{
+		}
+
+		public void EndInit()
+		{
+		}
+
+		internal object OnCellDataRequested(UltraDataRow row, UltraDataColumn column)
+		{
+			CellDataRequestedEventArgs e = new CellDataRequestedEventArgs(row, column);
+			if (this.CellDataRequested != null)
+				this.CellDataRequested(this, e);
+			return e.Data;
+		}
+
+		internal void OnInitializeDataRow(UltraDataRow row)
+		{
+			if (this.InitializeDataRow != null)
+				this.InitializeDataRow(this, new InitializeDataRowEventArgs(row));
+		}
+
+		bool IListSource.ContainsListCollection
+		{
+			get { return false; }
+		}
+
+		IList IListSource.GetList()
+		{
+			return this.Rows;
+		}
+	}
+}

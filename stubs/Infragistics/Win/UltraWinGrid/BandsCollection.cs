@@ -1,0 +1,47 @@
+// Stand-in for the vendor control library (not its code): the bands of a grid layout.
+using System.Collections;
+using System.Collections.Generic;
+
+namespace Infragistics.Win.UltraWinGrid
+{
+	public class BandsCollection : IEnumerable<UltraGridBand>
+	{
+		private readonly List<UltraGridBand> bands = new List<UltraGridBand>();
+
+		public int Count
+		{
+			get { return this.bands.Count; }
+		}
+
+		public UltraGridBand this[int index]
+		{
+			get { return this.bands[index]; }
+		}
+
+		internal void Add(UltraGridBand band)
+		{
+			band.Layout = this.Layout;
+			this.bands.Add(band);
+		}
+
+		public BandEnumerator GetEnumerator()
+		{
+			return new BandEnumerator(this.bands.GetEnumerator());
+		}
+
+		IEnumerator<UltraGridBand> IEnumerable<UltraGridBand>.GetEnumerator()
+		{
+			return this.GetEnumerator();
+		}
+
+		IEnumerator IEnumerable.GetEnumerator()
+		{
+			return this.GetEnumerator();
+		}
+
+		/// <summary>Drops every band but the first (the grid does this before it builds the bands of a new data source).</summary>
+		internal void RemoveChildBands() { if (this.bands.Count > 1) this.bands.RemoveRange(1, this.bands.Count - 1); }
+		/// <summary>The layout the bands belong to (set on each band added).</summary>
+		internal UltraGridLayout Layout { get; set; }
+	}
+}

@@ -1,0 +1,16 @@
+// Stand-in for the vendor control library (not its code): the header of a grid column.
+namespace Infragistics.Win.UltraWinGrid
+{
+	public class ColumnHeader : HeaderBase
+	{
+		public int VisiblePosition { get; set; }
+
+		/// <summary>The column this header heads.</summary>
+		internal UltraGridColumn Column { get; set; }
+
+		public override UltraGridBand Band
+		{
+			get { return this.Column == null ? null : this.Column.Band; }
+		}
+	}
+}

@@ -1,0 +1,9 @@
+// Stand-in for the vendor control library (not its code): the editor style of a grid column.
+namespace Infragistics.Win.UltraWinGrid
+{
+	public enum ColumnStyle
+	{
+		DropDownList,
+		Button
+	}
+}

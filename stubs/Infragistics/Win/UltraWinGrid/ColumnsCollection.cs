@@ -1,0 +1,63 @@
+// Stand-in for the vendor control library (not its code): the columns of a grid band, looked up by key.
+using System.Collections;
+using System.Collections.Generic;
+
+namespace Infragistics.Win.UltraWinGrid
+{
+	public class ColumnsCollection : IEnumerable<UltraGridColumn>
+	{
+		private readonly List<UltraGridColumn> columns = new List<UltraGridColumn>();
+
+		public int Count
+		{
+			get { return this.columns.Count; }
+		}
+
+		public UltraGridColumn this[string key]
+		{
+			get
+			{
+				foreach (UltraGridColumn column in this.columns)
+					if (column.Key == key)
+						return column;
+				throw new System.ArgumentException("No column with the key '" + key + "'.", "key");
+			}
+		}
+
+		internal void Add(UltraGridColumn column)
+		{
+			this.columns.Add(column);
+		}
+
+		/// <summary>Adds an unbound column; its cells keep the values set on them.</summary>
+		public UltraGridColumn Add(string key)
+		{
+			UltraGridColumn column = new UltraGridColumn(this.Band, key, null);
+			this.columns.Add(column);
+			return column;
+		}
+
+		internal void Clear()
+		{
+			this.columns.Clear();
+		}
+
+		public ColumnEnumerator GetEnumerator()
+		{
+			return new ColumnEnumerator(this.columns.GetEnumerator());
+		}
+
+		IEnumerator<UltraGridColumn> IEnumerable<UltraGridColumn>.GetEnumerator()
+		{
+			return this.GetEnumerator();
+		}
+
+		IEnumerator IEnumerable.GetEnumerator()
+		{
+			return this.GetEnumerator();
+		}
+
+		internal UltraGridBand Band { get; set; }
+		public bool Exists(string key) { foreach (UltraGridColumn column in this.columns) if (column.Key == key) return true; return false; }
+	}
+}

@@ -1,0 +1,25 @@
+// Stand-in for the vendor control library (not its code): the data of the document exporter's BeginExport event.
+using System;
+using System.ComponentModel;
+using Infragistics.Documents.Reports.Report;
+using Infragistics.Documents.Reports.Report.Grid;
+using Infragistics.Documents.Reports.Report.Section;
+using Infragistics.Documents.Reports.Report.Table;
+using Infragistics.Documents.Reports.Report.Tree;
+
+namespace Infragistics.Win.UltraWinGrid.DocumentExport
+{
+	public class BeginExportEventArgs : EventArgs
+	{
+		public BeginExportEventArgs(UltraGridLayout layout, RowsCollection rows, ISection section)
+		{
+			this.Layout = layout;
+			this.Rows = rows;
+			this.Section = section;
+		}
+
+		public UltraGridLayout Layout { get; private set; }
+		public RowsCollection Rows { get; private set; }
+		public ISection Section { get; private set; }
+	}
+}

@@ -1,0 +1,10 @@
+// Stand-in for the vendor control library (not its code): the default operator of a filter row cell.
+namespace Infragistics.Win.UltraWinGrid
+{
+	public enum FilterOperatorDefaultValue
+	{
+		Equals,
+		Contains,
+		StartsWith,
+	}
+}

@@ -1,0 +1,53 @@
+// Stand-in for the vendor control library (not its code): the base of the grid's column, group and band headers.
+namespace Infragistics.Win.UltraWinGrid
+{
+	public abstract class HeaderBase
+	{
+		/// <summary>Nothing is kept per header about editing in the stand-in.</summary>
+		internal void OnAfterHeaderExitEditMode()
+		{
+		}
+
+		public string Caption { get; set; }
+		public Appearance Appearance { get { return this.appearance ?? (this.appearance = new Appearance()); } set { this.appearance = value; } }
+		private Appearance appearance;
+		public int Height { get; set; } = 20;
+		public bool Enabled { get; set; } = true;
+		public ColScrollRegion ExclusiveColScrollRegion { get; set; }
+
+		/// <summary>The band the header belongs to.</summary>
+		public virtual UltraGridBand Band
+		{
+			get { return null; }
+		}
+
+		/// <summary>A plain stand-in: headers show their caption as text, without an editor.</summary>
+		public bool ShouldUseEditor
+		{
+			get { return false; }
+		}
+
+		public EmbeddableEditorBase EditorResolved
+		{
+			get { return null; }
+		}
+
+		public TextOrientationInfo TextOrientationResolved
+		{
+			get { return TextOrientationInfo.Horizontal; }
+		}
+
+		/// <summary>Takes the header's appearance, then the band's and the layout's header appearance, then control-coloured defaults.</summary>
+		public void ResolveAppearance(ref AppearanceData appData, AppearancePropFlags flags)
+		{
+			AppearanceData.Merge(ref appData, this.appearance, ref flags);
+			if (this.Band != null)
+			{
+				AppearanceData.Merge(ref appData, this.Band.Override.HeaderAppearance, ref flags);
+				if (this.Band.Layout != null)
+					AppearanceData.Merge(ref appData, this.Band.Layout.Override.HeaderAppearance, ref flags);
+			}
+			AppearanceData.ResolveDefaults(ref appData, System.Drawing.SystemColors.Control, ref flags);
+		}
+	}
+}

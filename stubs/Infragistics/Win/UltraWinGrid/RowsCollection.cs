@@ -1,0 +1,115 @@
+// Stand-in for the vendor control library (not its code): the grid's rows, one for each item of the bound list.
+using System.Collections;
+using System.Collections.Generic;
+using System.Data;
+
+namespace Infragistics.Win.UltraWinGrid
+{
+	public class RowsCollection : IEnumerable<UltraGridRow>
+	{
+		private readonly UltraGrid grid;
+		private readonly Dictionary<object, UltraGridRow> rows = new Dictionary<object, UltraGridRow>();
+
+		private readonly UltraGridBand band;
+		private readonly IList childList;
+		private UltraGridRow filterRow;
+
+		internal RowsCollection(UltraGrid grid)
+		{
+			this.grid = grid;
+		}
+
+		/// <summary>The rows of a child band under one parent row.</summary>
+		internal RowsCollection(UltraGrid grid, UltraGridBand band, UltraGridRow parentRow, IList childList)
+		{
+			this.grid = grid;
+			this.band = band;
+			this.ParentRow = parentRow;
+			this.childList = childList;
+		}
+
+		internal UltraGridBand Band
+		{
+			get { return this.band ?? this.grid.DisplayLayout.Bands[0]; }
+		}
+
+		internal UltraGridRow ParentRow { get; private set; }
+
+		/// <summary>The grid's list for the top rows, the parent's child list otherwise.</summary>
+		internal IList List
+		{
+			get { return this.band == null ? this.grid.List : this.childList; }
+		}
+
+		/// <summary>The row of the band's filter cells.</summary>
+		public UltraGridRow FilterRow
+		{
+			get { return this.filterRow ?? (this.filterRow = new UltraGridRow(this.grid, null) { ParentCollection = this }); }
+		}
+
+		/// <summary>Expands every row, with recursive also every descendant row.</summary>
+		public void ExpandAll(bool recursive)
+		{
+			foreach (UltraGridRow row in this)
+			{
+				row.Expanded = true;
+				if (recursive)
+					foreach (RowsCollection childRows in row.ChildRowsCollections)
+						childRows.ExpandAll(true);
+			}
+		}
+
+		public int Count
+		{
+			get { return this.List == null ? 0 : this.List.Count; }
+		}
+
+		public UltraGridRow this[int index]
+		{
+			get { return this.GetRow(this.List[index]); }
+		}
+
+		internal void Reset()
+		{
+			this.rows.Clear();
+		}
+
+		public IEnumerator<UltraGridRow> GetEnumerator()
+		{
+			List<UltraGridRow> current = new List<UltraGridRow>();
+			if (this.List != null)
+				foreach (object listObject in this.List)
+					current.Add(this.GetRow(listObject));
+			return current.GetEnumerator();
+		}
+
+		IEnumerator IEnumerable.GetEnumerator()
+		{
+			return this.GetEnumerator();
+		}
+
+		private UltraGridRow GetRow(object listObject)
+		{
+			DataRowView view = listObject as DataRowView;
+			object key = view != null ? view.Row : listObject;
+			UltraGridRow row;
+			if (!this.rows.TryGetValue(key, out row))
+			{
+				row = new UltraGridRow(this.grid, listObject);
+				row.ParentCollection = this;
+				this.rows.Add(key, row);
+			}
+			row.ListObject = listObject;
+			return row;
+		}
+
+		/// <summary>Rows here are data rows; the stand-in grid does not group rows.</summary>
+		public bool IsGroupByRows
+		{
+			get { return false; }
+		}
+
+		public SummaryValuesCollection SummaryValues { get { return this.summaryValues ?? (this.summaryValues = new SummaryValuesCollection()); } }
+		private SummaryValuesCollection summaryValues;
+	}
+}

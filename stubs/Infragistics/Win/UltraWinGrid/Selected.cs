@@ -1,0 +1,18 @@
+// Stand-in for the vendor control library (not its code): what is selected in a grid.
+namespace Infragistics.Win.UltraWinGrid
+{
+	public class Selected
+	{
+		private readonly SelectedCellsCollection cells;
+
+		internal Selected(UltraGrid grid)
+		{
+			this.cells = new SelectedCellsCollection(grid);
+		}
+
+		public SelectedCellsCollection Cells
+		{
+			get { return this.cells; }
+		}
+	}
+}

@@ -1,0 +1,47 @@
+// Stand-in for the vendor control library (not its code): the columns a grid band is sorted or grouped by.
+using System.Collections;
+using System.Collections.Generic;
+
+namespace Infragistics.Win.UltraWinGrid
+{
+	public class SortedColumnsCollection : IEnumerable<UltraGridColumn>
+	{
+		private readonly UltraGridBand band;
+		private readonly List<UltraGridColumn> columns = new List<UltraGridColumn>();
+
+		internal SortedColumnsCollection(UltraGridBand band)
+		{
+			this.band = band;
+		}
+
+		public int Count
+		{
+			get { return this.columns.Count; }
+		}
+
+		public UltraGridColumn this[int index]
+		{
+			get { return this.columns[index]; }
+		}
+
+		/// <summary>Adds the band's column with that key; its SortIndicator and IsGroupByColumn keep the given order and grouping.</summary>
+		public int Add(string key, bool descending, bool groupBy)
+		{
+			UltraGridColumn column = this.band.Columns[key];
+			column.SortIndicator = descending ? SortIndicator.Descending : SortIndicator.Ascending;
+			column.IsGroupByColumn = groupBy;
+			this.columns.Add(column);
+			return this.columns.Count - 1;
+		}
+
+		public IEnumerator<UltraGridColumn> GetEnumerator()
+		{
+			return this.columns.GetEnumerator();
+		}
+
+		IEnumerator IEnumerable.GetEnumerator()
+		{
+			return this.GetEnumerator();
+		}
+	}
+}

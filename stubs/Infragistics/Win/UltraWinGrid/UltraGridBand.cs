@@ -1,0 +1,181 @@
+// Stand-in for the vendor control library (not its code): one level of grid rows with its columns.
+namespace Infragistics.Win.UltraWinGrid
+{
+	public class UltraGridBand
+	{
+		private readonly ColumnsCollection columns = new ColumnsCollection();
+
+		public UltraGridBand()
+		{
+			this.columns.Band = this;
+		}
+
+		public ColumnsCollection Columns
+		{
+			get { return this.columns; }
+		}
+
+		/// <summary>The band's list name: the list's name for the top band, the field name for a child band.</summary>
+		public string Key { get; internal set; }
+		public UltraGridOverride Override { get; } = new UltraGridOverride();
+		public bool ColHeadersVisible { get; set; } = true;
+		public int Indentation { get; set; }
+		public SortedColumnsCollection SortedColumns { get { return this.sortedColumns ?? (this.sortedColumns = new SortedColumnsCollection(this)); } }
+		private SortedColumnsCollection sortedColumns;
+		internal UltraGridBand ParentBand { get; set; }
+		/// <summary>For a child band: the parent list object's field that holds this band's list.</summary>
+		internal System.ComponentModel.PropertyDescriptor ChildProperty { get; set; }
+
+		/// <summary>The layout the band belongs to.</summary>
+		public UltraGridLayout Layout { get; internal set; }
+
+		public int Index
+		{
+			get
+			{
+				int index = 0;
+				foreach (UltraGridBand band in this.Layout.Bands)
+				{
+					if (band == this)
+						return index;
+					index++;
+				}
+				return -1;
+			}
+		}
+
+		public bool Hidden { get; set; }
+
+		/// <summary>Hidden itself, under a hidden parent band, or deeper than the layout's MaxBandDepth.</summary>
+		public bool HiddenResolved
+		{
+			get
+			{
+				if (this.Hidden || (this.ParentBand != null && this.ParentBand.HiddenResolved))
+					return true;
+				return this.Layout != null && this.Layout.MaxBandDepth > 0 && this.Depth >= this.Layout.MaxBandDepth;
+			}
+		}
+
+		/// <summary>0 for the top band, 1 for its child bands, and so on.</summary>
+		internal int Depth
+		{
+			get { return this.ParentBand == null ? 0 : this.ParentBand.Depth + 1; }
+		}
+
+		public bool CardView { get; set; }
+		public bool UseRowLayout { get; set; }
+		public RowLayoutLabelStyle RowLayoutLabelStyle { get; set; }
+		public BandHeader Header { get { return this.header ?? (this.header = new BandHeader(this)); } }
+		private BandHeader header;
+		public bool HeaderVisible { get; set; }
+		public bool GroupHeadersVisible { get; set; } = true;
+		public GroupsCollection Groups { get; } = new GroupsCollection();
+		public SummariesCollection Summaries { get; } = new SummariesCollection();
+		public bool AutoPreviewEnabled { get; set; }
+		public string AutoPreviewField { get; set; }
+
+		/// <summary>The band's setting, else the layout's; OncePerRowIsland when neither sets one.</summary>
+		public HeaderPlacement HeaderPlacementResolved
+		{
+			get
+			{
+				if (this.Override.HeaderPlacement != HeaderPlacement.Default)
+					return this.Override.HeaderPlacement;
+				if (this.Layout != null && this.Layout.Override.HeaderPlacement != HeaderPlacement.Default)
+					return this.Layout.Override.HeaderPlacement;
+				return HeaderPlacement.OncePerRowIsland;
+			}
+		}
+
+		public GroupBySummaryDisplayStyle GroupBySummaryDisplayStyleResolved
+		{
+			get { return GroupBySummaryDisplayStyle.Text; }
+		}
+
+		/// <summary>The indent of a group-by row under another, in pixels.</summary>
+		public int IndentationGroupByRowResolved
+		{
+			get { return 20; }
+		}
+
+		public UIElementBorderStyle BorderStyleCellResolved
+		{
+			get
+			{
+				if (this.Override.BorderStyleCell != UIElementBorderStyle.Default)
+					return this.Override.BorderStyleCell;
+				if (this.Layout != null && this.Layout.Override.BorderStyleCell != UIElementBorderStyle.Default)
+					return this.Layout.Override.BorderStyleCell;
+				return UIElementBorderStyle.Solid;
+			}
+		}
+
+		public UIElementBorderStyle BorderStyleHeaderResolved
+		{
+			get { return UIElementBorderStyle.Solid; }
+		}
+
+		public UIElementBorderStyle BorderStyleSummaryValueResolved
+		{
+			get { return UIElementBorderStyle.Solid; }
+		}
+
+		public UIElementBorderStyle BorderStyleSummaryFooterCaptionResolved
+		{
+			get { return UIElementBorderStyle.Solid; }
+		}
+
+		/// <summary>A plain stand-in: group-by summaries are not indented.</summary>
+		public int CalcGroupBySummariesIndent(RowsCollection rows)
+		{
+			return 0;
+		}
+
+		/// <summary>The width of the area left of a child band's cells: its Indentation, 20 pixels when unset; none for the top band.</summary>
+		private int PreRowAreaWidth
+		{
+			get { return this.ParentBand == null ? 0 : (this.Indentation > 0 ? this.Indentation : 20); }
+		}
+
+		/// <summary>The width from the origin to the band's right edge: the pre-row area (row selectors are not shown) and the visible columns.</summary>
+		public int GetExtent(BandOrigin origin)
+		{
+			int width = 0;
+			foreach (UltraGridColumn column in this.Columns)
+				if (!column.Hidden)
+					width += column.Width;
+			return origin == BandOrigin.PreRowArea ? this.PreRowAreaWidth + width : width;
+		}
+
+		/// <summary>The x of the origin: a child band's pre-row area starts where its parent band's cells start.</summary>
+		public int GetOrigin(BandOrigin origin)
+		{
+			int preRowArea = this.ParentBand == null ? 0 : this.ParentBand.GetOrigin(BandOrigin.RowSelector);
+			return origin == BandOrigin.PreRowArea ? preRowArea : preRowArea + this.PreRowAreaWidth;
+		}
+
+		/// <summary>Whether any band of the layout is a child of this one (visible ones only when asked).</summary>
+		public bool HasChildBands(bool excludeHiddenBands)
+		{
+			foreach (UltraGridBand band in this.Layout.Bands)
+				if (band.ParentBand == this && !(excludeHiddenBands && band.Hidden))
+					return true;
+			return false;
+		}
+
+		/// <summary>For headers: the band's and the layout's header appearance, then control-coloured defaults.</summary>
+		public void ResolveAppearance(ref AppearanceData appData, ref ResolveAppearanceContext context)
+		{
+			AppearancePropFlags flags = context.UnresolvedProps;
+			if (typeof(HeaderBase).IsAssignableFrom(context.ObjectType))
+			{
+				AppearanceData.Merge(ref appData, this.Override.HeaderAppearance, ref flags);
+				if (this.Layout != null)
+					AppearanceData.Merge(ref appData, this.Layout.Override.HeaderAppearance, ref flags);
+				AppearanceData.ResolveDefaults(ref appData, System.Drawing.SystemColors.Control, ref flags);
+			}
+			context.UnresolvedProps = flags;
+		}
+	}
+}

@@ -1,0 +1,96 @@
+// Stand-in for the vendor control library (not its code): a grid cell: its value is the column's field of the row's list object (shown through the column's value list); a value the field refuses raises the grid's Error event.
+using System;
+
+namespace Infragistics.Win.UltraWinGrid
+{
+	public class UltraGridCell
+	{
+		private object unboundValue;
+
+		internal UltraGridCell(UltraGridRow row, UltraGridColumn column)
+		{
+			this.Row = row;
+			this.Column = column;
+		}
+
+		public UltraGridRow Row { get; private set; }
+		public UltraGridColumn Column { get; private set; }
+		public Activation Activation { get; set; }
+
+		public object Value
+		{
+			get
+			{
+				if (this.Column.Property == null)
+					return this.unboundValue;
+				return this.Column.Property.GetValue(this.Row.ListObject);
+			}
+			set
+			{
+				if (this.Column.Property == null)
+				{
+					this.unboundValue = value;
+					return;
+				}
+				try
+				{
+					this.Column.Property.SetValue(this.Row.ListObject, value);
+				}
+				catch (Exception exception)
+				{
+					ErrorEventArgs e = new ErrorEventArgs(exception);
+					this.Row.Grid.OnError(e);
+					if (!e.Cancel)
+						throw;
+				}
+			}
+		}
+
+		/// <summary>The display text of the column's value list item for the value, else the value as text.</summary>
+		public string Text
+		{
+			get
+			{
+				object value = this.Value;
+				if (this.Column.ValueList != null)
+				{
+					int index = -1;
+					string text = this.Column.ValueList.GetText(value, ref index);
+					if (index >= 0)
+						return text;
+				}
+				return value == null ? string.Empty : value.ToString();
+			}
+		}
+
+		public bool CanEnterEditMode
+		{
+			get { return this.Activation == Activation.AllowEdit; }
+		}
+
+		public bool IsInEditMode { get; private set; }
+
+		public bool EnterEditMode()
+		{
+			if (!this.CanEnterEditMode)
+				return false;
+			this.IsInEditMode = true;
+			return true;
+		}
+
+		public Appearance Appearance { get { return this.appearance ?? (this.appearance = new Appearance()); } set { this.appearance = value; } }
+		private Appearance appearance;
+		public bool Hidden { get; set; }
+		public string ToolTipText { get; set; }
+
+		public UltraGridBand Band
+		{
+			get { return this.Column.Band; }
+		}
+
+		public EmbeddableEditorBase EditorResolved
+		{
+			get { return this.Row.GetEditorResolved(this.Column); }
+		}
+	}
+}

@@ -1,0 +1,149 @@
+// Stand-in for the vendor control library (not its code): a grid column; a bound column reads and writes its field of each row's list object.
+using System.ComponentModel;
+
+namespace Infragistics.Win.UltraWinGrid
+{
+	public class UltraGridColumn
+	{
+		private readonly ColumnHeader header = new ColumnHeader();
+
+		internal UltraGridColumn(UltraGridBand band, string key, PropertyDescriptor property)
+		{
+			this.Band = band;
+			this.Key = key;
+			this.Property = property;
+			this.header.Caption = key;
+			this.header.Column = this;
+		}
+
+		public UltraGridBand Band { get; private set; }
+		public string Key { get; private set; }
+
+		public ColumnHeader Header
+		{
+			get { return this.header; }
+		}
+
+		public ColumnStyle Style { get; set; }
+		public Nullable Nullable { get; set; }
+		public IValueList ValueList { get; set; }
+		public AutoCompleteMode AutoCompleteMode { get; set; }
+
+		/// <summary>The field of the list objects this column shows (null for an unbound column).</summary>
+		internal PropertyDescriptor Property { get; private set; }
+
+		public bool Hidden { get; set; }
+		public bool LockedWidth { get; set; }
+		public int Width { get; set; } = 100;
+		public int MinWidth { get; set; }
+		public int MaxWidth { get; set; }
+		public System.ComponentModel.Component EditorComponent { get; set; }
+		public CellClickAction CellClickAction { get; set; }
+		public DefaultableBoolean FilterClearButtonVisible { get; set; }
+		public FilterOperandStyle FilterOperandStyle { get; set; }
+		public Appearance CellButtonAppearance { get; set; } = new Appearance();
+		public ButtonDisplayStyle ButtonDisplayStyle { get; set; }
+		public SortIndicator SortIndicator { get; set; }
+		public bool IsGroupByColumn { get; set; }
+
+		private System.Type dataType;
+
+		/// <summary>The type set, else the bound field's type (string for an unbound column).</summary>
+		public System.Type DataType
+		{
+			get { return this.dataType ?? (this.Property != null ? this.Property.PropertyType : typeof(string)); }
+			set { this.dataType = value; }
+		}
+
+		/// <summary>The owner the filter operator drop-down of the column's filter cells asks for its list.</summary>
+		internal EmbeddableEditorOwnerBase FilterOperatorEditorOwnerInfo { get; set; }
+
+		public Appearance CellAppearance { get { return this.cellAppearance ?? (this.cellAppearance = new Appearance()); } set { this.cellAppearance = value; } }
+		private Appearance cellAppearance;
+		public EmbeddableEditorBase Editor { get; set; }
+		public string Formula { get; set; }
+		public string Format { get; set; }
+		public string NullText { get; set; }
+		public DefaultableBoolean CellMultiLine { get; set; }
+
+		public UltraGridLayout Layout
+		{
+			get { return this.Band == null ? null : this.Band.Layout; }
+		}
+
+		public int Index
+		{
+			get
+			{
+				int index = 0;
+				foreach (UltraGridColumn column in this.Band.Columns)
+				{
+					if (column == this)
+						return index;
+					index++;
+				}
+				return -1;
+			}
+		}
+
+		public string NullTextResolved
+		{
+			get { return this.NullText ?? string.Empty; }
+		}
+
+		public DefaultableBoolean CellMultiLineResolved
+		{
+			get { return this.CellMultiLine == DefaultableBoolean.True ? DefaultableBoolean.True : DefaultableBoolean.False; }
+		}
+
+		/// <summary>Columns here hold field values; child lists are bands of their own.</summary>
+		public bool IsChaptered
+		{
+			get { return false; }
+		}
+
+		public RowLayoutColumnInfo RowLayoutColumnInfo { get { return this.rowLayoutColumnInfo ?? (this.rowLayoutColumnInfo = new RowLayoutColumnInfo()); } }
+		private RowLayoutColumnInfo rowLayoutColumnInfo;
+
+		public System.Drawing.Size CellSizeResolved
+		{
+			get { return new System.Drawing.Size(this.Width, 20); }
+		}
+
+		/// <summary>The editor set, else a check box editor for a true/false column and a text editor for others.</summary>
+		public EmbeddableEditorBase EditorResolved
+		{
+			get
+			{
+				if (this.Editor != null)
+					return this.Editor;
+				bool isBool = this.Property != null && (this.Property.PropertyType == typeof(bool) || this.Property.PropertyType == typeof(bool?));
+				return this.defaultEditor ?? (this.defaultEditor = isBool ? (EmbeddableEditorBase)new CheckEditor() : new EditorWithText());
+			}
+		}
+		private EmbeddableEditorBase defaultEditor;
+
+		/// <summary>A plain stand-in: the column keeps its width.</summary>
+		public void PerformAutoResize(PerformAutoSizeType autoSizeType)
+		{
+		}
+
+		/// <summary>The text the grid shows for the value: the value list's display text, the value formatted with Format, or NullText for no value.</summary>
+		public string GetCellText(UltraGridRow row, object value)
+		{
+			if (value == null || value is System.DBNull)
+				return this.NullTextResolved;
+			if (this.ValueList != null)
+			{
+				int index = -1;
+				string text = this.ValueList.GetText(value, ref index);
+				if (index >= 0)
+					return text;
+			}
+			System.IFormattable formattable = value as System.IFormattable;
+			if (formattable != null && !string.IsNullOrEmpty(this.Format))
+				return formattable.ToString(this.Format, null);
+			return value.ToString();
+		}
+	}
+}

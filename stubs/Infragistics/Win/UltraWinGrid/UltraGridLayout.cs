@@ -1,0 +1,158 @@
+// Stand-in for the vendor control library (not its code): the grid's layout: bands, value lists and settings.
+using System;
+using System.ComponentModel;
+using System.Drawing;
+using System.Runtime.Serialization;
+
+namespace Infragistics.Win.UltraWinGrid
+{
+	/// <summary>The stand-in piece of the layout; 308_InfragisticsWin holds the other piece.</summary>
+	public partial class UltraGridLayout : Infragistics.Shared.KeyedSubObjectBase, ICloneable, ISelectionStrategyProvider, ISerializable, IImageListProvider, Infragistics.Win.ISupportPresets
+	{
+		private readonly BandsCollection bands = new BandsCollection();
+		private readonly ValueListsCollection valueLists = new ValueListsCollection();
+		private readonly UltraGridOverride @override = new UltraGridOverride();
+
+		public UltraGridLayout()
+		{
+			this.bands.Layout = this;
+			this.bands.Add(new UltraGridBand());
+		}
+
+		public AutoFitStyle AutoFitStyle { get; set; }
+
+		public BandsCollection Bands
+		{
+			get { return this.bands; }
+		}
+
+		public ValueListsCollection ValueLists
+		{
+			get { return this.valueLists; }
+		}
+
+		public UltraGridOverride Override
+		{
+			get { return this.@override; }
+		}
+
+		public Appearance Appearance { get; set; } = new Appearance();
+		public UIElementBorderStyle BorderStyle { get; set; }
+		public DefaultableBoolean CaptionVisible { get; set; }
+		public GroupByBox GroupByBox { get; } = new GroupByBox();
+		public int MaxColScrollRegions { get; set; }
+		public int MaxRowScrollRegions { get; set; }
+		public ScrollBounds ScrollBounds { get; set; }
+		public ScrollStyle ScrollStyle { get; set; }
+		public ViewStyleBand ViewStyleBand { get; set; }
+		public RowConnectorStyle RowConnectorStyle { get; set; }
+		public Infragistics.Win.UltraWinScrollBar.ScrollBarLook ScrollBarLook { get; set; } = new Infragistics.Win.UltraWinScrollBar.ScrollBarLook();
+		/// <summary>The rows of the grid this layout belongs to.</summary>
+		public RowsCollection Rows { get { return this.Grid.Rows; } }
+		internal UltraGrid Grid { get { return this.grid as UltraGrid; } set { this.grid = value; } }
+		/// <summary>The grid or drop-down the layout belongs to.</summary>
+		internal UltraGridBase grid;
+		/// <summary>A plain stand-in: columns keep their widths.</summary>
+		public void PerformAutoResizeColumns(bool sizeHiddenColumns, PerformAutoSizeType autoSizeType, AutoResizeColumnWidthOptions columnAutoSizeOptions) { }
+
+		/// <summary>True for a copy of a layout made for printing or exporting; the stand-in grids export their display layout itself.</summary>
+		public bool IsExportLayout { get; internal set; }
+		public int InterBandSpacing { get; set; }
+		/// <summary>The number of band levels shown; 0 for all.</summary>
+		public int MaxBandDepth { get; set; }
+		public System.Drawing.Color RowConnectorColor { get; set; }
+
+		public System.Drawing.Color RowConnectorColorResolved
+		{
+			get { return this.RowConnectorColor.IsEmpty ? System.Drawing.SystemColors.ControlDark : this.RowConnectorColor; }
+		}
+
+		public RowConnectorStyle RowConnectorStyleResolved
+		{
+			get { return this.RowConnectorStyle == RowConnectorStyle.Default ? RowConnectorStyle.Dotted : this.RowConnectorStyle; }
+		}
+
+		public UIElement UIElement { get { return this.uiElement ?? (this.uiElement = new UltraGridUIElement(this.Grid)); } }
+		private UIElement uiElement;
+
+		/// <summary>The layout's appearance over a window-coloured background.</summary>
+		public void ResolveLayoutAppearance(ref AppearanceData appData, ref AppearancePropFlags flags, bool ignoreOverrides)
+		{
+			AppearanceData.Merge(ref appData, this.Appearance, ref flags);
+			AppearanceData.ResolveDefaults(ref appData, System.Drawing.SystemColors.Window, ref flags);
+		}
+
+		public UltraGridLayout(string key) : this()
+		{
+			this.Key = key;
+		}
+
+		/// <summary>The stand-in's own unscaled indent of group-by rows.</summary>
+		private const int DEFAULT_UNSCALTED_GROUPBYROW_INDENT = 15;
+
+		private CancelEventHandler embeddableEditor_BeforeHeaderEnterEditModeEventHandler;
+		private EventHandler embeddableEditor_AfterHeaderEnterEditModeEventHandler;
+		private BeforeExitEditModeEventHandler embeddableEditor_BeforeHeaderExitEditModeEventHandler;
+		private EventHandler embeddableEditor_AfterHeaderExitEditModeEventHandler;
+		private CancelEventHandler embeddableEditor_BeforeHeaderDropDownEventHandler;
+		private EventHandler embeddableEditor_AfterHeaderCloseupEventHandler;
+		private EventHandler embeddableEditor_HeaderSelectionChangedEventHandler;
+		private bool forceExitEditOperationFlag;
+		private bool cancellingEditOperationFlag;
+		private EventArgs lastAutoSizeEditEventArgs;
+		private Image cardExpansionImage;
+		private Image cardExpansionImageInverse;
+		private Image defaultDataErrorImage;
+		private RowSelectorImages rowSelectorImages;
+
+		/// <summary>The header being edited (or last edited).</summary>
+		internal HeaderBase ActiveHeader { get; set; }
+
+		internal EmbeddableUIElementBase EmbeddableElementBeingEdited { get; set; }
+
+		internal bool HasRowSelectorImages
+		{
+			get { return this.rowSelectorImages != null; }
+		}
+
+		public RowSelectorImages RowSelectorImages
+		{
+			get { return this.rowSelectorImages ?? (this.rowSelectorImages = new RowSelectorImages()); }
+		}
+
+		/// <summary>No header editing engine in the stand-in: entering edit mode keeps nothing.</summary>
+		internal void OnHeaderEditorBeforeEnterEditMode(object sender, CancelEventArgs e)
+		{
+		}
+
+		internal void OnHeaderEditorAfterEnterEditMode(object sender, EventArgs e)
+		{
+		}
+
+		internal void OnHeaderEditorBeforeExitEditMode(object sender, BeforeExitEditModeEventArgs e)
+		{
+		}
+
+		/// <summary>No fonts are cached by the stand-in.</summary>
+		internal void OnBaseFontChanged()
+		{
+		}
+
+		/// <summary>The width of one side of the border style.</summary>
+		internal int GetBorderThickness(UIElementBorderStyle borderStyle)
+		{
+			return DrawUtility.CalculateBorderWidths(borderStyle).Left;
+		}
+
+		/// <summary>A shallow copy.</summary>
+		public object Clone()
+		{
+			return this.MemberwiseClone();
+		}
+
+		void ISerializable.GetObjectData(SerializationInfo info, StreamingContext context)
+		{
+			info.AddValue("Key", this.Key);
+		}
+	}
+}

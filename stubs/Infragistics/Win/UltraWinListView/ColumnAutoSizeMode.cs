@@ -1,0 +1,9 @@
+// Stand-in for the vendor control library (not its code): what a list view column sizes itself to.
+namespace Infragistics.Win.UltraWinListView
+{
+	public enum ColumnAutoSizeMode
+	{
+		Default,
+		None,
+	}
+}

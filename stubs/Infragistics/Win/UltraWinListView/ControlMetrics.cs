@@ -1,0 +1,63 @@
+// Stand-in for the vendor control library (not its code): the list view's sizes (plain: the stand-in's own fixed values; sizes follow the client area unless set).
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinListView
+{
+	internal class ControlMetrics : UltraListViewElement
+	{
+		internal const int minimumColumnWidth = 10;
+		internal static readonly Size columnHeaderTextPadding = new Size(4, 2);
+		internal static readonly Size columnHeaderImagePadding = new Size(2, 2);
+		internal static readonly Size sortIndicatorSize = new Size(8, 7);
+		internal static readonly Size sortIndicatorPadding = new Size(3, 3);
+
+		private Size? itemViewableAreaSize;
+		private Size? itemContainerSize;
+
+		internal ControlMetrics(UltraListView listView) : base(listView)
+		{
+		}
+
+		/// <summary>The height of the Details view's column header area.</summary>
+		public int ColumnHeaderHeight { get; set; } = 20;
+
+		/// <summary>The width of the filler header after the last column.</summary>
+		public int DummyColumnHeaderWidth { get; set; }
+
+		public Size ItemViewableAreaSize
+		{
+			get { return this.itemViewableAreaSize ?? this.ListView.ClientSize; }
+			set { this.itemViewableAreaSize = value; }
+		}
+
+		public Size ItemContainerSize
+		{
+			get { return this.itemContainerSize ?? this.ItemViewableAreaSize; }
+			set { this.itemContainerSize = value; }
+		}
+
+		public Size GetContainerSizeIconic(VisibleItemsCollection items)
+		{
+			return this.ItemContainerSize;
+		}
+
+		public Size GetContainerSizeList(VisibleItemsCollection items)
+		{
+			return this.ItemContainerSize;
+		}
+
+		/// <summary>The stand-in does not scroll: the first visible item, at no offset.</summary>
+		public object GetFirstVisibleGroupOrItem(int scrollPosition, out int offset)
+		{
+			offset = 0;
+			VisibleItemsCollection items = this.ListView.VisibleItems;
+			return items.Count > 0 ? items[0] : null;
+		}
+
+		public Size MeasureString(string text, ref AppearanceData appData)
+		{
+			return TextRenderer.MeasureText(text ?? string.Empty, this.ListView.Font);
+		}
+	}
+}

@@ -1,0 +1,72 @@
+// Stand-in for the vendor control library (not its code): the base of the list view's columns (the main column and the sub-item columns).
+using System;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinListView
+{
+	public abstract class UltraListViewColumnBase
+	{
+		private ColumnSettingsResolved settingsResolved;
+		private Appearance headerAppearance;
+		private string text = string.Empty;
+		private string nullText = string.Empty;
+
+		internal UltraListViewColumnBase(UltraListView control, string key)
+		{
+			this.Control = control;
+			this.Key = key;
+		}
+
+		public UltraListView Control { get; internal set; }
+		public string Key { get; set; }
+
+		public string Text
+		{
+			get { return this.text; }
+			set { this.text = value ?? string.Empty; }
+		}
+
+		public string NullText
+		{
+			get { return this.nullText; }
+			set { this.nullText = value ?? string.Empty; }
+		}
+
+		/// <summary>0 or less means the default width.</summary>
+		public int Width { get; set; }
+		public DefaultableBoolean AllowMoving { get; set; }
+		public DefaultableBoolean AllowSizing { get; set; }
+		public DefaultableBoolean AllowSorting { get; set; }
+		public DefaultableBoolean ShowSortIndicators { get; set; }
+		public ColumnAutoSizeMode AutoSizeMode { get; set; }
+		public Sorting Sorting { get; set; }
+		public int VisiblePositionInDetailsView { get; set; }
+		public EmbeddableEditorBase Editor { get; set; }
+		public object EditorComponent { get; set; }
+		public Type DataType { get; set; } = typeof(string);
+		public string Format { get; set; }
+		public IFormatProvider FormatProvider { get; set; }
+		public IValueList ValueList { get; set; }
+
+		public Appearance HeaderAppearance
+		{
+			get { return this.headerAppearance ?? (this.headerAppearance = new Appearance()); }
+			set { this.headerAppearance = value; }
+		}
+
+		public bool HasHeaderAppearance
+		{
+			get { return this.headerAppearance != null; }
+		}
+
+		internal ColumnSettingsResolved SettingsResolved
+		{
+			get { return this.settingsResolved ?? (this.settingsResolved = new ColumnSettingsResolved(this)); }
+		}
+
+		public override string ToString()
+		{
+			return this.Key;
+		}
+	}
+}

@@ -1,0 +1,44 @@
+// Stand-in for the vendor control library (not its code): the groups of the list view.
+using System.Collections;
+using System.Collections.Generic;
+
+namespace Infragistics.Win.UltraWinListView
+{
+	public class UltraListViewGroupsCollection : IEnumerable<UltraListViewGroup>
+	{
+		private readonly List<UltraListViewGroup> groups = new List<UltraListViewGroup>();
+		private readonly UltraListView control;
+
+		internal UltraListViewGroupsCollection(UltraListView control)
+		{
+			this.control = control;
+		}
+
+		public int Count
+		{
+			get { return this.groups.Count; }
+		}
+
+		public UltraListViewGroup this[int index]
+		{
+			get { return this.groups[index]; }
+		}
+
+		public UltraListViewGroup Add(string key)
+		{
+			UltraListViewGroup group = new UltraListViewGroup(this.control, key);
+			this.groups.Add(group);
+			return group;
+		}
+
+		public IEnumerator<UltraListViewGroup> GetEnumerator()
+		{
+			return this.groups.GetEnumerator();
+		}
+
+		IEnumerator IEnumerable.GetEnumerator()
+		{
+			return this.GetEnumerator();
+		}
+	}
+}

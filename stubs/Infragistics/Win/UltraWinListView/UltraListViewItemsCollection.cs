@@ -1,0 +1,56 @@
+// Stand-in for the vendor control library (not its code): the items of the list view.
+using System.Collections;
+using System.Collections.Generic;
+
+namespace Infragistics.Win.UltraWinListView
+{
+	public class UltraListViewItemsCollection : IEnumerable<UltraListViewItem>
+	{
+		private readonly List<UltraListViewItem> items = new List<UltraListViewItem>();
+		private readonly UltraListView control;
+
+		internal UltraListViewItemsCollection(UltraListView control)
+		{
+			this.control = control;
+		}
+
+		public int Count
+		{
+			get { return this.items.Count; }
+		}
+
+		public UltraListViewItem this[int index]
+		{
+			get { return this.items[index]; }
+		}
+
+		public UltraListViewItem Add(string key, object value)
+		{
+			UltraListViewItem item = new UltraListViewItem(value, null) { Key = key };
+			this.Add(item);
+			return item;
+		}
+
+		public void Add(UltraListViewItem item)
+		{
+			item.Control = this.control;
+			this.items.Add(item);
+		}
+
+		public void AddRange(UltraListViewItem[] items)
+		{
+			foreach (UltraListViewItem item in items)
+				this.Add(item);
+		}
+
+		public IEnumerator<UltraListViewItem> GetEnumerator()
+		{
+			return this.items.GetEnumerator();
+		}
+
+		IEnumerator IEnumerable.GetEnumerator()
+		{
+			return this.GetEnumerator();
+		}
+	}
+}

@@ -1,0 +1,13 @@
+// Stand-in for the vendor control library (not its code): the value of one item in one sub-item column.
+namespace Infragistics.Win.UltraWinListView
+{
+	public class UltraListViewSubItem : UltraListViewItemBase
+	{
+		public UltraListViewSubItem()
+		{
+		}
+
+		public UltraListViewItem Item { get; internal set; }
+		public UltraListViewSubItemColumn Column { get; internal set; }
+	}
+}

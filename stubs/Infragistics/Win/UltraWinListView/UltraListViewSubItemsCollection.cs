@@ -1,0 +1,50 @@
+// Stand-in for the vendor control library (not its code): the sub-items of an item, one for each sub-item column.
+using System.Collections.Generic;
+
+namespace Infragistics.Win.UltraWinListView
+{
+	public class UltraListViewSubItemsCollection
+	{
+		private readonly Dictionary<UltraListViewSubItemColumn, UltraListViewSubItem> subItems = new Dictionary<UltraListViewSubItemColumn, UltraListViewSubItem>();
+		private readonly UltraListViewItem item;
+
+		internal UltraListViewSubItemsCollection(UltraListViewItem item)
+		{
+			this.item = item;
+		}
+
+		/// <summary>True when the column's sub-item was made (by reading or setting it) or a value was given for it.</summary>
+		public bool HasSubItem(UltraListViewSubItemColumn column)
+		{
+			return this.subItems.ContainsKey(column) || this.GivenValueIndex(column) >= 0;
+		}
+
+		/// <summary>The column's sub-item, made on first use (holding the value given for it, if any).</summary>
+		public UltraListViewSubItem this[UltraListViewSubItemColumn column]
+		{
+			get
+			{
+				UltraListViewSubItem subItem;
+				if (!this.subItems.TryGetValue(column, out subItem))
+				{
+					subItem = new UltraListViewSubItem { Item = this.item, Column = column };
+					int index = this.GivenValueIndex(column);
+					if (index >= 0)
+						subItem.Value = this.item.SubItemValues[index];
+					this.subItems.Add(column, subItem);
+				}
+				return subItem;
+			}
+		}
+
+		private int GivenValueIndex(UltraListViewSubItemColumn column)
+		{
+			object[] values = this.item.SubItemValues;
+			UltraListView control = this.item.Control;
+			if (values == null || control == null)
+				return -1;
+			int index = control.SubItemColumns.IndexOf(column);
+			return index < values.Length ? index : -1;
+		}
+	}
+}

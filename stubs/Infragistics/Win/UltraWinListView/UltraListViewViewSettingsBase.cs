@@ -1,0 +1,13 @@
+// Stand-in for the vendor control library (not its code): the settings every view of the list view has.
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinListView
+{
+	public abstract class UltraListViewViewSettingsBase
+	{
+		/// <summary>A negative size (the initial value) takes the default image size.</summary>
+		public Size ImageSize { get; set; } = new Size(-1, -1);
+		public ImageList ImageList { get; set; }
+	}
+}

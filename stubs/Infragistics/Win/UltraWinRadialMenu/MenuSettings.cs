@@ -1,0 +1,70 @@
+// Stand-in for the vendor control library (not its code): the size and wedge layout settings of a radial menu; each change counts up Version.
+using System.Drawing;
+using Infragistics.Win.UltraWinRadialMenu.Internal;
+using Infragistics.Win.UltraWinRadialMenu.Shared;
+
+namespace Infragistics.Win.UltraWinRadialMenu
+{
+	public class MenuSettings : IMenuSettings
+	{
+		private Size size = new Size(200, 200);
+		private SizeF centerButtonImageSize = new SizeF(16, 16);
+		private int wedgeCount = 8;
+		private int outerRingThickness = 20;
+		private float rotationInDegrees;
+		private float rotationAsPercentageOfWedge;
+		private int wedgeSpacingInDegrees;
+		private GraphicsPathMenuMetrics metrics;
+
+		public Size Size
+		{
+			get { return this.size; }
+			set { this.size = value; this.Version++; }
+		}
+
+		public SizeF CenterButtonImageSize
+		{
+			get { return this.centerButtonImageSize; }
+			set { this.centerButtonImageSize = value; this.Version++; }
+		}
+
+		public int WedgeCount
+		{
+			get { return this.wedgeCount; }
+			set { this.wedgeCount = value; this.Version++; }
+		}
+
+		public int OuterRingThickness
+		{
+			get { return this.outerRingThickness; }
+			set { this.outerRingThickness = value; this.Version++; }
+		}
+
+		public float RotationInDegrees
+		{
+			get { return this.rotationInDegrees; }
+			set { this.rotationInDegrees = value; this.Version++; }
+		}
+
+		public float RotationAsPercentageOfWedge
+		{
+			get { return this.rotationAsPercentageOfWedge; }
+			set { this.rotationAsPercentageOfWedge = value; this.Version++; }
+		}
+
+		public int WedgeSpacingInDegrees
+		{
+			get { return this.wedgeSpacingInDegrees; }
+			set { this.wedgeSpacingInDegrees = value; this.Version++; }
+		}
+
+		/// <summary>Counts the changes of the settings.</summary>
+		public int Version { get; private set; }
+
+		/// <summary>The geometry of the menu for these settings.</summary>
+		internal GraphicsPathMenuMetrics Metrics
+		{
+			get { return this.metrics ?? (this.metrics = new GraphicsPathMenuMetrics(this)); }
+		}
+	}
+}

@@ -1,0 +1,116 @@
+// Stand-in for the vendor control library (not its code): a tab control; the selected tab's page fills the area below a row of tab captions.
+using System;
+using System.ComponentModel;
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinTabControl
+{
+	public class UltraTabControl : UltraTabControlBase, ISupportInitialize
+	{
+		private const int HeaderHeight = 22;
+		private UltraTab selectedTab;
+
+		public UltraTabControl()
+		{
+			this.Tabs = new UltraTabsCollection(this);
+			this.SetStyle(ControlStyles.ResizeRedraw | ControlStyles.OptimizedDoubleBuffer, true);
+		}
+
+		public override UltraTabsCollection Tabs { get; }
+		public UltraTabSharedControlsPage SharedControlsPage { get; set; }
+		public UltraTabControlStyle Style { get; set; }
+
+		public override UltraTabControlStyle StyleResolved
+		{
+			get { return this.Style; }
+		}
+
+		public override UltraTab SelectedTab
+		{
+			get { return this.selectedTab; }
+			set
+			{
+				if (this.selectedTab == value)
+					return;
+				this.selectedTab = value;
+				this.ShowSelectedPage();
+				this.Invalidate();
+			}
+		}
+
+		internal void OnTabsChanged()
+		{
+			if (this.selectedTab == null && this.Tabs.Count > 0)
+				this.SelectedTab = this.Tabs[0];
+			else
+				this.ShowSelectedPage();
+			this.Invalidate();
+		}
+
+		private void ShowSelectedPage()
+		{
+			foreach (UltraTab tab in this.Tabs)
+			{
+				if (tab.TabPage == null)
+					continue;
+				bool selected = tab == this.selectedTab;
+				if (selected)
+				{
+					tab.TabPage.Bounds = new Rectangle(1, HeaderHeight + 1, Math.Max(0, this.Width - 2), Math.Max(0, this.Height - HeaderHeight - 2));
+					tab.TabPage.BringToFront();
+				}
+				tab.TabPage.Visible = selected;
+			}
+		}
+
+		private Rectangle GetTabRectangle(int index)
+		{
+			int x = 0;
+			for (int i = 0; ; i++)
+			{
+				int width = TextRenderer.MeasureText(this.Tabs[i].Text ?? string.Empty, this.Font).Width + 20;
+				if (i == index)
+					return new Rectangle(x, 0, width, HeaderHeight);
+				x += width;
+			}
+		}
+
+		protected override void OnResize(EventArgs e)
+		{
+			base.OnResize(e);
+			this.ShowSelectedPage();
+		}
+
+		protected override void OnPaint(PaintEventArgs e)
+		{
+			base.OnPaint(e);
+			for (int i = 0; i < this.Tabs.Count; i++)
+			{
+				Rectangle bounds = this.GetTabRectangle(i);
+				bool selected = this.Tabs[i] == this.selectedTab;
+				e.Graphics.FillRectangle(selected ? SystemBrushes.Window : SystemBrushes.Control, bounds);
+				e.Graphics.DrawRectangle(SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
+				TextRenderer.DrawText(e.Graphics, this.Tabs[i].Text, this.Font, bounds, this.ForeColor, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter);
+			}
+		}
+
+		protected override void OnMouseDown(MouseEventArgs e)
+		{
+			base.OnMouseDown(e);
+			for (int i = 0; i < this.Tabs.Count; i++)
+			{
+				if (this.GetTabRectangle(i).Contains(e.Location))
+					this.SelectedTab = this.Tabs[i];
+			}
+		}
+
+		public void BeginInit()
+		{
+		}
+
+		public void EndInit()
+		{
+		}
+	}
+}

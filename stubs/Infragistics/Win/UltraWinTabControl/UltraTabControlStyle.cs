@@ -1,0 +1,13 @@
+// Stand-in for the vendor control library (not its code): the look of a tab control.
+namespace Infragistics.Win.UltraWinTabControl
+{
+	public enum UltraTabControlStyle
+	{
+		Default,
+		Flat,
+		NotePage,
+		NotePageFlat,
+		VisualStudio2005,
+		Wizard,
+	}
+}

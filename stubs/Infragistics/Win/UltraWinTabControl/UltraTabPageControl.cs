@@ -1,0 +1,9 @@
+// Stand-in for the vendor control library (not its code): the page of controls shown for a tab.
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinTabControl
+{
+	public class UltraTabPageControl : Panel
+	{
+	}
+}

@@ -1,0 +1,54 @@
+// Stand-in for the vendor control library (not its code): the tabs of a tab control.
+using System.Collections;
+using System.Collections.Generic;
+
+namespace Infragistics.Win.UltraWinTabControl
+{
+	public class UltraTabsCollection : IEnumerable<UltraTab>
+	{
+		private readonly List<UltraTab> tabs = new List<UltraTab>();
+		private readonly UltraTabControl owner;
+
+		internal UltraTabsCollection(UltraTabControl owner)
+		{
+			this.owner = owner;
+		}
+
+		public int Count
+		{
+			get { return this.tabs.Count; }
+		}
+
+		/// <summary>The number of visible tabs.</summary>
+		public int VisibleTabsCount
+		{
+			get { return this.tabs.FindAll(t => t.Visible).Count; }
+		}
+
+		public UltraTab this[int index]
+		{
+			get { return this.tabs[index]; }
+		}
+
+		public UltraTab this[string key]
+		{
+			get { return this.tabs.Find(t => t.Key == key); }
+		}
+
+		public void AddRange(UltraTab[] tabs)
+		{
+			this.tabs.AddRange(tabs);
+			this.owner.OnTabsChanged();
+		}
+
+		public IEnumerator<UltraTab> GetEnumerator()
+		{
+			return this.tabs.GetEnumerator();
+		}
+
+		IEnumerator IEnumerable.GetEnumerator()
+		{
+			return this.GetEnumerator();
+		}
+	}
+}

@@ -1,0 +1,8 @@
+// Stand-in for the vendor control library (not its code): the settings of one placement of a tool.
+namespace Infragistics.Win.UltraWinToolbars
+{
+	public class InstanceProps
+	{
+		public bool IsFirstInGroup { get; set; }
+	}
+}

@@ -1,0 +1,8 @@
+// Stand-in for the vendor control library (not its code): the settings of a popup menu tool.
+namespace Infragistics.Win.UltraWinToolbars
+{
+	public class PopupMenuSettings
+	{
+		public DefaultableBoolean IsSideStripVisible { get; set; }
+	}
+}

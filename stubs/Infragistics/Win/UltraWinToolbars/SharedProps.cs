@@ -1,0 +1,19 @@
+// Stand-in for the vendor control library (not its code): the settings all instances of a tool share (caption, visibility, enabled state, tag).
+namespace Infragistics.Win.UltraWinToolbars
+{
+	public class SharedProps
+	{
+		private readonly AppearancesSmall appearancesSmall = new AppearancesSmall();
+
+		public string Caption { get; set; }
+		public bool Visible { get; set; } = true;
+		public bool Enabled { get; set; } = true;
+		public object Tag { get; set; }
+		public string ToolTipText { get; set; }
+
+		public AppearancesSmall AppearancesSmall
+		{
+			get { return this.appearancesSmall; }
+		}
+	}
+}

@@ -1,0 +1,15 @@
+// Stand-in for the vendor control library (not its code): data of a click on a tool.
+using System;
+
+namespace Infragistics.Win.UltraWinToolbars
+{
+	public class ToolClickEventArgs : EventArgs
+	{
+		public ToolClickEventArgs(ToolBase tool)
+		{
+			this.Tool = tool;
+		}
+
+		public ToolBase Tool { get; private set; }
+	}
+}

@@ -1,0 +1,10 @@
+// Stand-in for the vendor control library (not its code): the look of toolbars and menus.
+namespace Infragistics.Win.UltraWinToolbars
+{
+	public enum ToolbarStyle
+	{
+		Default,
+		Office2003,
+		Office2007,
+	}
+}

@@ -1,0 +1,31 @@
+// Stand-in for the vendor control library (not its code): node settings of a tree, a tree level or one node (Default defers to the next level up).
+using System;
+using System.Drawing;
+
+namespace Infragistics.Win.UltraWinTree
+{
+	[Serializable]
+	public class Override
+	{
+		private Appearance nodeAppearance;
+
+		public DefaultableBoolean AllowCopy { get; set; }
+		public DefaultableBoolean AllowCut { get; set; }
+		public DefaultableBoolean AllowDelete { get; set; }
+		public DefaultableBoolean AllowPaste { get; set; }
+		public DefaultableBoolean LabelEdit { get; set; }
+		public DefaultableBoolean HotTracking { get; set; }
+		public DefaultableBoolean ReserveImageSpace { get; set; }
+		public Size ImageSize { get; set; }
+		public SelectType SelectionType { get; set; }
+		public NodeStyle NodeStyle { get; set; }
+		public NodeDoubleClickAction NodeDoubleClickAction { get; set; }
+		public TipStyleNode TipStyleNode { get; set; }
+
+		public Appearance NodeAppearance
+		{
+			get { return this.nodeAppearance ?? (this.nodeAppearance = new Appearance()); }
+			set { this.nodeAppearance = value; }
+		}
+	}
+}

@@ -1,0 +1,261 @@
+// Stand-in for the vendor control library (not its code): a node of a tree; its check state is carried to its children and parents.
+using System.Collections.Generic;
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinTree
+{
+	public class UltraTreeNode
+	{
+		private TreeNodesCollection nodes;
+		private Override nodeOverride;
+		private CheckState checkedState = CheckState.Unchecked;
+
+		public UltraTreeNode()
+		{
+		}
+
+		public UltraTreeNode(string key, string text)
+		{
+			this.Key = key;
+			this.Text = text;
+		}
+
+		public string Key { get; set; }
+		public string Text { get; set; }
+		public object Tag { get; set; }
+		public bool Expanded { get; set; }
+		public Rectangle Bounds { get; internal set; }
+
+		internal TreeNodesCollection ParentCollection { get; set; }
+
+		public TreeNodesCollection Nodes
+		{
+			get { return this.nodes ?? (this.nodes = new TreeNodesCollection(null, this)); }
+		}
+
+		internal bool HasNodes
+		{
+			get { return this.nodes != null && this.nodes.Count > 0; }
+		}
+
+		public Override Override
+		{
+			get { return this.nodeOverride ?? (this.nodeOverride = new Override()); }
+			set { this.nodeOverride = value; }
+		}
+
+		internal bool HasOverride
+		{
+			get { return this.nodeOverride != null; }
+		}
+
+		public UltraTreeNode Parent
+		{
+			get { return this.ParentCollection != null ? this.ParentCollection.ParentNode : null; }
+		}
+
+		public UltraTree Control
+		{
+			get { return this.ParentCollection != null ? this.ParentCollection.Tree : null; }
+		}
+
+		public int Index
+		{
+			get { return this.ParentCollection != null ? this.ParentCollection.IndexOf(this) : -1; }
+		}
+
+		public int Level
+		{
+			get { return this.Parent == null ? 0 : this.Parent.Level + 1; }
+		}
+
+		public bool Selected
+		{
+			get
+			{
+				UltraTree tree = this.Control;
+				foreach (UltraTreeNode node in tree != null ? (IEnumerable<UltraTreeNode>)tree.SelectedNodes : new UltraTreeNode[0])
+					if (node == this)
+						return true;
+				return false;
+			}
+			set
+			{
+				UltraTree tree = this.Control;
+				if (tree == null)
+					return;
+				if (value)
+				{
+					tree.SelectedNodes.Clear();
+					tree.SelectedNodes.Add(this);
+				}
+				else
+				{
+					tree.SelectedNodes.Remove(this);
+				}
+				tree.Invalidate();
+			}
+		}
+
+		public CheckState CheckedState
+		{
+			get { return this.checkedState; }
+			set
+			{
+				List<UltraTreeNode> affected = new List<UltraTreeNode>();
+				this.SetCheckedState(value, affected);
+				affected.Insert(0, this);
+				for (UltraTreeNode parent = this.Parent; parent != null; parent = parent.Parent)
+				{
+					if (parent.UpdateCheckedStateFromChildren())
+						affected.Add(parent);
+				}
+
+				UltraTree tree = this.Control;
+				if (tree != null)
+					tree.OnAfterCheckSynchronizationComplete(affected);
+			}
+		}
+
+		private void SetCheckedState(CheckState value, List<UltraTreeNode> affected)
+		{
+			this.checkedState = value;
+			if (value == CheckState.Indeterminate || this.nodes == null)
+				return;
+
+			foreach (UltraTreeNode child in this.nodes)
+			{
+				if (child.checkedState != value)
+					affected.Add(child);
+				child.SetCheckedState(value, affected);
+			}
+		}
+
+		private bool UpdateCheckedStateFromChildren()
+		{
+			if (this.nodes == null || this.nodes.Count == 0)
+				return false;
+
+			bool allChecked = true, allUnchecked = true;
+			foreach (UltraTreeNode child in this.nodes)
+			{
+				allChecked &= child.checkedState == CheckState.Checked;
+				allUnchecked &= child.checkedState == CheckState.Unchecked;
+			}
+
+			CheckState state = allChecked ? CheckState.Checked : allUnchecked ? CheckState.Unchecked : CheckState.Indeterminate;
+			if (state == this.checkedState)
+				return false;
+			this.checkedState = state;
+			return true;
+		}
+
+		public bool AllowCutResolved
+		{
+			get { return this.Resolve(o => o.AllowCut); }
+		}
+
+		public bool AllowCopyResolved
+		{
+			get { return this.Resolve(o => o.AllowCopy); }
+		}
+
+		public bool AllowPasteResolved
+		{
+			get { return this.Resolve(o => o.AllowPaste); }
+		}
+
+		public bool AllowDeleteResolved
+		{
+			get { return this.Resolve(o => o.AllowDelete); }
+		}
+
+		// The node's own setting, then its level's, then the tree's; false when none is set.
+		private bool Resolve(System.Func<Override, DefaultableBoolean> setting)
+		{
+			UltraTree tree = this.Control;
+			Override[] overrides =
+			{
+				this.nodeOverride,
+				tree != null ? tree.NodeLevelOverrides.Find(this.Level) : null,
+				tree != null ? tree.Override : null,
+			};
+			foreach (Override o in overrides)
+			{
+				if (o != null && setting(o) != DefaultableBoolean.Default)
+					return setting(o) == DefaultableBoolean.True;
+			}
+			return false;
+		}
+
+		public void Remove()
+		{
+			if (this.ParentCollection != null)
+				this.ParentCollection.Remove(this);
+		}
+
+		public void Reposition(TreeNodesCollection nodes)
+		{
+			nodes.Add(this);
+		}
+
+		public void Reposition(UltraTreeNode node, NodePosition position)
+		{
+			TreeNodesCollection target = node.ParentCollection;
+			if (target == null || node == this)
+				return;
+
+			this.Remove();
+			int index = target.IndexOf(node);
+			switch (position)
+			{
+				case NodePosition.First: target.Insert(0, this); break;
+				case NodePosition.Previous: target.Insert(index, this); break;
+				case NodePosition.Next: target.Insert(index + 1, this); break;
+				default: target.Add(this); break;
+			}
+		}
+
+		internal UltraTreeNode Clone()
+		{
+			UltraTreeNode clone = new UltraTreeNode(this.Key, this.Text);
+			clone.Tag = this.Tag;
+			clone.Expanded = this.Expanded;
+			if (this.nodeOverride != null)
+			{
+				clone.Override.AllowCopy = this.nodeOverride.AllowCopy;
+				clone.Override.AllowCut = this.nodeOverride.AllowCut;
+				clone.Override.AllowDelete = this.nodeOverride.AllowDelete;
+				clone.Override.AllowPaste = this.nodeOverride.AllowPaste;
+				clone.Override.LabelEdit = this.nodeOverride.LabelEdit;
+				clone.Override.NodeAppearance.Image = this.nodeOverride.NodeAppearance.Image;
+			}
+			if (this.nodes != null)
+				foreach (UltraTreeNode child in this.nodes)
+					clone.Nodes.Add(child.Clone());
+			return clone;
+		}
+
+		internal bool IsAncestorOf(UltraTreeNode node)
+		{
+			for (UltraTreeNode n = node; n != null; n = n.Parent)
+				if (n == this)
+					return true;
+			return false;
+		}
+
+		internal List<int> PositionPath()
+		{
+			List<int> path = new List<int>();
+			for (UltraTreeNode n = this; n != null; n = n.Parent)
+				path.Insert(0, n.Index);
+			return path;
+		}
+
+		public override string ToString()
+		{
+			return this.Text;
+		}
+	}
+}

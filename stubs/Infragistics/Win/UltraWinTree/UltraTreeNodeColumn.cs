@@ -1,0 +1,64 @@
+// Stand-in for the vendor control library (not its code): a column of the tree's column sets: its key, header text, settings and grid-bag layout info.
+using System;
+using System.Drawing;
+
+namespace Infragistics.Win.UltraWinTree
+{
+	public class UltraTreeNodeColumn
+	{
+		private ColumnSettingsResolved settingsResolved;
+		private ColumnMetrics metrics;
+		private CellLayoutItem cellLayoutItem;
+		private readonly UltraTreeNodeLayoutInfo layoutInfo = new UltraTreeNodeLayoutInfo();
+
+		public UltraTreeNodeColumn()
+		{
+		}
+
+		public UltraTreeNodeColumn(string key)
+		{
+			this.Key = key;
+		}
+
+		public string Key { get; set; }
+		public string Text { get; set; }
+		public DefaultableBoolean Visible { get; set; }
+		public bool Hidden { get; set; }
+		public DefaultableBoolean AllowSorting { get; set; }
+		public DefaultableBoolean HeaderWrapText { get; set; }
+		public NodeLayoutLabelPosition LabelPosition { get; set; }
+		public HeaderStyle HeaderStyle { get; set; }
+		public UIElementBorderStyle BorderStyleCell { get; set; }
+		public UIElementBorderStyle BorderStyleColumnHeader { get; set; }
+		public Size ColumnHeaderImageSize { get; set; }
+
+		/// <summary>The column set the column was added to.</summary>
+		public UltraTreeColumnSet ColumnSet { get; internal set; }
+
+		/// <summary>The tree of the column's column set.</summary>
+		public UltraTree Control
+		{
+			get { return this.ColumnSet != null ? this.ColumnSet.Control : null; }
+		}
+
+		public UltraTreeNodeLayoutInfo LayoutInfo
+		{
+			get { return this.layoutInfo; }
+		}
+
+		internal ColumnSettingsResolved SettingsResolved
+		{
+			get { return this.settingsResolved ?? (this.settingsResolved = new ColumnSettingsResolved(this)); }
+		}
+
+		internal ColumnMetrics Metrics
+		{
+			get { return this.metrics ?? (this.metrics = new ColumnMetrics(this)); }
+		}
+
+		internal CellLayoutItem CellLayoutItem
+		{
+			get { return this.cellLayoutItem ?? (this.cellLayoutItem = new CellLayoutItem(this)); }
+		}
+	}
+}

@@ -1,0 +1,127 @@
+// Stand-in for the vendor control library (not its code): a keyed list of data values with display texts.
+namespace Infragistics.Win
+{
+	public class ValueList : IValueList
+	{
+		private readonly ValueListItemsCollection valueListItems = new ValueListItemsCollection();
+
+		public ValueList()
+		{
+		}
+
+		public ValueList(string key)
+		{
+			this.Key = key;
+		}
+
+		public string Key { get; set; }
+
+		public ValueListItemsCollection ValueListItems
+		{
+			get { return this.valueListItems; }
+		}
+
+		public object GetValue(string text, ref int index)
+		{
+			for (int i = 0; i < this.valueListItems.Count; i++)
+			{
+				if (this.valueListItems[i].DisplayText == text)
+				{
+					index = i;
+					return this.valueListItems[i].DataValue;
+				}
+			}
+			index = -1;
+			return null;
+		}
+
+		/// <summary>An enum data value also matches the number it stands for.</summary>
+		public string GetText(object dataValue, ref int index)
+		{
+			for (int i = 0; i < this.valueListItems.Count; i++)
+			{
+				object itemValue = this.valueListItems[i].DataValue;
+				if (object.Equals(itemValue, dataValue)
+					|| (itemValue is System.Enum && dataValue != null && dataValue.GetType() == System.Enum.GetUnderlyingType(itemValue.GetType())
+						&& object.Equals(System.Convert.ChangeType(itemValue, dataValue.GetType()), dataValue)))
+				{
+					index = i;
+					return this.valueListItems[i].DisplayText;
+				}
+			}
+			index = -1;
+			return null;
+		}
+
+		/// <summary>The stand-in list never drops down.</summary>
+		public bool IsDroppedDown
+		{
+			get { return false; }
+		}
+
+		/// <summary>No drop-down to scroll in the stand-in.</summary>
+		internal void ProcessOnMouseWheel(System.Windows.Forms.MouseEventArgs e)
+		{
+		}
+
+		private AppearancesCollection appearances;
+		private IValueListOwner owner;
+
+		/// <summary>Raised with the list's change notices.</summary>
+		public event Infragistics.Shared.SubObjectPropChangeEventHandler SubObjectPropChanged;
+
+		public int ItemHeight { get; set; }
+		public int MaxDropDownItems { get; set; }
+
+		/// <summary>The appearances the list's items refer to (null until InitAppearances).</summary>
+		public AppearancesCollection Appearances
+		{
+			get { return this.appearances; }
+		}
+
+		public void InitAppearances(AppearancesCollection appearances)
+		{
+			this.appearances = appearances;
+		}
+
+		/// <summary>The owner the list is active for.</summary>
+		internal IValueListOwner Owner
+		{
+			get { return this.owner; }
+		}
+
+		void IValueList.Activate(IValueListOwner owner)
+		{
+			this.owner = owner;
+		}
+
+		void IValueList.DeActivate(IValueListOwner owner)
+		{
+			if (this.owner == owner)
+				this.owner = null;
+		}
+
+		/// <summary>The stand-in list has no drop-down to open.</summary>
+		bool IValueList.DropDown(System.Drawing.Rectangle rect, int selectedItemIndex, string text)
+		{
+			return false;
+		}
+
+		void IValueList.CloseUp()
+		{
+		}
+
+		/// <summary>The index of the selected item, -1 for none.</summary>
+		public int SelectedIndex { get; set; } = -1;
+
+		int IValueList.SelectedItemIndex
+		{
+			get { return this.SelectedIndex; }
+		}
+
+		public void Dispose()
+		{
+			this.owner = null;
+		}
+	}
+}

@@ -1,0 +1,260 @@
+using System;
+using System.IO;
+using System.Linq;
+using System.Reflection;
+using System.Windows.Forms;
+using Infragistics.Win.UltraWinEditors;
+using Infragistics.Win.UltraWinGrid;
+using Infragistics.Win.UltraWinLiveTileView;
+using Infragistics.Win.UltraWinToolbars;
+using Infragistics.Win.UltraWinTree;
+using SamplesBrowser.FeatureSampleData;
+using SamplesBrowser.Validation;
+using Xunit;
+
+namespace SamplesBrowser.Tests
+{
+	[Collection("SampleTree")]
+	public class BrowserTests
+	{
+		private readonly SampleTree tree;
+
+		public BrowserTests(SampleTree tree)
+		{
+			this.tree = tree;
+		}
+
+		private static T Get<T>(object owner, string field)
+		{
+			return (T)owner.GetType().GetField(field, BindingFlags.Instance | BindingFlags.NonPublic).GetValue(owner);
+		}
+
+		private static void Call(object owner, string method, params object[] args)
+		{
+			owner.GetType().GetMethod(method, BindingFlags.Instance | BindingFlags.NonPublic).Invoke(owner, args);
+		}
+
+		private static frmMain ShowBrowser()
+		{
+			frmMain form = new frmMain();
+			form.Show();
+			for (int i = 0; i < 20; i++)
+				Application.DoEvents();
+			return form;
+		}
+
+		private static void ClickTool(frmMain form, string key)
+		{
+			UltraToolbarsManager manager = Get<UltraToolbarsManager>(form, "ultraToolbarsManager1");
+			Call(form, "ultraToolbarsManager1_ToolClick", manager, new ToolClickEventArgs(manager.Tools[key]));
+		}
+
+		[Fact]
+		public void CommandLineShowsHelpOrSetsTheValidationOptions()
+		{
+			TextReader stdin = Console.In;
+			TextWriter stdout = Console.Out;
+			StringWriter help = new StringWriter();
+			Console.SetIn(new StringReader("\n"));
+			Console.SetOut(help);
+			try
+			{
+				Assert.Equal(0, Program.ParseCommandLineArguments(new[] { "/?" }));
+			}
+			finally
+			{
+				Console.SetIn(stdin);
+				Console.SetOut(stdout);
+			}
+			Assert.Contains("/logToFile", help.ToString());
+
+			string log = Path.Combine(this.tree.Root, "log.txt");
+			try
+			{
+				Assert.Equal(1, Program.ParseCommandLineArguments(new[] { "/logToFile:" + log, "/showLogFileOnError", "/showErrorsDialogOnError", "/buildSamplesIfNeeded" }));
+				Assert.Equal(log, ValidationManager.LogFileName);
+				Assert.True(ValidationManager.ShowLogFileOnError);
+				Assert.True(ValidationManager.ShowErrorsDialogOnError);
+				Assert.True(ValidationManager.BuildSamplesIfNeeded);
+
+				ValidationManager.LogNoSolutionFilesFoundError(this.tree.SamplesFolder);
+			}
+			finally
+			{
+				ValidationManager.LogFileName = null;
+				ValidationManager.ShowLogFileOnError = false;
+				ValidationManager.ShowErrorsDialogOnError = false;
+				ValidationManager.BuildSamplesIfNeeded = false;
+			}
+			Assert.Contains("NoSampleSolutionFilesFound: No sample sln files found.", File.ReadAllText(log));
+		}
+
+		/// <summary>
+		/// Two copies started by the program's launcher: the first shows its help and waits for a
+		/// key; the second finds it running and stops before it parses its arguments.
+		/// </summary>
+		[Fact]
+		public void SecondCopyStopsWhileTheFirstRuns()
+		{
+			string folder = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../Samples/bin/356_SamplesBrowser"));
+			Func<System.Diagnostics.Process> start = () => System.Diagnostics.Process.Start(new System.Diagnostics.ProcessStartInfo(Path.Combine(folder, "SamplesBrowser"), "SamplesBrowser.exe /?")
+			{
+				WorkingDirectory = folder,
+				UseShellExecute = false,
+				RedirectStandardInput = true,
+				RedirectStandardOutput = true,
+			});
+			using (System.Diagnostics.Process first = start())
+			{
+				Assert.StartsWith("SamplesBrowser", first.StandardOutput.ReadLine());
+				using (System.Diagnostics.Process second = start())
+				{
+					System.Threading.Tasks.Task<string> output = second.StandardOutput.ReadToEndAsync();
+					bool exited = second.WaitForExit(5000);
+					if (!exited)
+						second.Kill();
+					second.WaitForExit();
+					Assert.False(exited);
+					Assert.DoesNotContain("SamplesBrowser", output.Result);
+				}
+				first.StandardInput.WriteLine();
+				Assert.True(first.WaitForExit(10000));
+			}
+		}
+
+		[Fact]
+		public void ShowcaseTilesAreGroupedByCategory()
+		{
+			using (frmMain form = ShowBrowser())
+			{
+				UltraLiveTileView tiles = Get<UltraLiveTileView>(form, "lvtMain");
+				var groups = tiles.Groups.ToDictionary(g => g.Key, g => g.Tiles.Select(t => (string)t.Tag).ToList());
+
+				Assert.Equal(new[] { "Finance", "Healthcare" }, groups.Keys.OrderBy(k => k));
+				Assert.Equal(new[] { "FinanceSample" }, groups["Finance"]);
+				Assert.Equal(new[] { "HealthSample" }, groups["Healthcare"]);
+			}
+		}
+
+		[Fact]
+		public void FeatureSamplesAreListedFilteredAndFoundByTheirCode()
+		{
+			using (frmMain form = ShowBrowser())
+			{
+				UltraTree filter = Get<UltraTree>(form, "treFilter");
+				UltraGrid grid = Get<UltraGrid>(form, "ugFeatureSamples");
+				UltraTextEditor search = Get<UltraTextEditor>(form, "txtSearch");
+				FeatureSamplesByCategory categories = SampleData.Instance.FeatureSamplesByCategory;
+
+				Assert.Equal("Grid", filter.GetNodeByKey("Control:WinGrid").Text);
+				Assert.NotNull(filter.GetNodeByKey("FeatureCategory:Display"));
+				Assert.Equal(new[] { "WhatsNew", "Editors", "Grids" }, grid.Rows.Select(r => r.Cells["Name"].Text));
+				Samples displaySamples = categories.FullList["Grids"].SampleControls.FullList["WinGrid"].SampleFeatures.FullList["Display"].Samples;
+				Assert.Equal("FeatureSample", displaySamples.GetVisibleItem(0).Name);
+
+				// Unchecking the grid control hides its category; checking all shows it again.
+				filter.GetNodeByKey("Control:WinGrid").CheckedState = CheckState.Unchecked;
+				Assert.Equal(new[] { "WhatsNew", "Editors" }, grid.Rows.Select(r => r.Cells["Name"].Text));
+				Call(form, "btnSelectAll_Click", null, EventArgs.Empty);
+				Assert.Equal(3, grid.Rows.Count);
+
+				// The search text is looked up in the samples' code files.
+				search.Text = "UniqueSearchToken";
+				Assert.Equal(new[] { "FeatureSample" }, SampleData.Instance.FeatureSamplesFilterCriteria.FilteredInSamplesByText.Select(s => s.Name));
+				Assert.Equal(new[] { "Grids" }, grid.Rows.Select(r => r.Cells["Name"].Text));
+
+				search.Text = "nosuchtext";
+				Assert.Equal(0, categories.FilteredInCount);
+				Assert.Equal(0, grid.Rows.Count);
+
+				search.Text = string.Empty;
+				Assert.Equal(3, grid.Rows.Count);
+			}
+		}
+
+		[Fact]
+		public void FavoritesAreEditedSavedAndLoadedAgain()
+		{
+			string favoritesFile = UserSettings.GetFavoritesFileName();
+			if (File.Exists(favoritesFile))
+				File.Delete(favoritesFile);
+
+			using (frmMain form = ShowBrowser())
+			{
+				UltraLiveTileView tiles = Get<UltraLiveTileView>(form, "lvtMain");
+				UltraTree favorites = Get<UltraTree>(form, "treFavorites");
+
+				// "Add to favorites" from the bar of the selected showcase tile.
+				tiles.SelectedTiles.Add(tiles.Groups["Finance"].Tiles[0]);
+				Call(form, "lvtShowcase_ApplicationBarButtonClick", tiles, new ApplicationBarButtonClickEventArgs(new ApplicationBarButton { Key = "Add to favorites" }));
+				UltraTreeNode favorite = favorites.Nodes[0];
+				Assert.Equal("FinanceSample", favorite.Tag);
+
+				favorites.SelectedNodes.Clear();
+				ClickTool(form, "New Folder");
+				UltraTreeNode folder = favorites.Nodes[1];
+				Assert.Equal("New Folder", folder.Text);
+
+				// Copy the favorite into the folder, then move the original there too.
+				favorite.Selected = true;
+				ClickTool(form, "Copy");
+				folder.Selected = true;
+				ClickTool(form, "Paste");
+				favorite.Selected = true;
+				ClickTool(form, "Cut");
+				folder.Selected = true;
+				ClickTool(form, "Paste");
+				Assert.Equal(new[] { folder }, favorites.Nodes);
+				Assert.Equal(2, folder.Nodes.Count);
+
+				// Delete asks first; the test answers OK.
+				folder.Nodes[0].Selected = true;
+				Timer answer = new Timer { Interval = 100 };
+				answer.Tick += (s, e) =>
+				{
+					foreach (Form open in Application.OpenForms.Cast<Form>().Where(f => f.Text == "Confirm?").ToList())
+						open.DialogResult = DialogResult.OK;
+				};
+				answer.Start();
+				ClickTool(form, "Delete");
+				answer.Stop();
+				Assert.Equal(1, folder.Nodes.Count);
+
+				form.Close();
+			}
+			Assert.True(File.Exists(favoritesFile));
+
+			using (frmMain form = ShowBrowser())
+			{
+				UltraTree favorites = Get<UltraTree>(form, "treFavorites");
+				Assert.Equal(new[] { "New Folder" }, favorites.Nodes.Select(n => n.Text));
+				Assert.Equal(new object[] { "FinanceSample" }, favorites.Nodes[0].Nodes.Select(n => n.Tag));
+				Assert.False(favorites.Nodes[0].Nodes[0].AllowPasteResolved);
+				form.Close();
+			}
+		}
+
+		[Fact]
+		public void ErrorsDialogListsTheValidationErrors()
+		{
+			ValidationManager.ShowErrorsDialogOnError = true;
+			try
+			{
+				using (frmMain form = ShowBrowser())
+				{
+					ErrorsDialog dialog = Application.OpenForms.OfType<ErrorsDialog>().Single();
+					UltraGrid grid = Get<UltraGrid>(dialog, "ugErrorsList");
+
+					Assert.Equal(ValidationManager.Errors.Count, grid.Rows.Count);
+					UltraGridRow missing = grid.Rows.Single(r => (ErrorType)r.Cells["ErrorType"].Value == ErrorType.AssemblyFileForProjectNotFound);
+					Assert.Contains("Missing.csproj", missing.Cells["Description"].Text);
+					dialog.Close();
+				}
+			}
+			finally
+			{
+				ValidationManager.ShowErrorsDialogOnError = false;
+			}
+		}
+	}
+}
