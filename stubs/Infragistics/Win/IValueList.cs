@@ -24,5 +24,11 @@ namespace Infragistics.Win
 
 		/// <summary>The index of the selected item, -1 for none.</summary>
 		int SelectedItemIndex { get; }
+
+		/// <summary>The number of items.</summary>
+		int ItemCount { get; }
+
+		/// <summary>The display text of the item at the index.</summary>
+		string GetText(int index);
 	}
 }

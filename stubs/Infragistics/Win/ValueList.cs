@@ -123,5 +123,15 @@ namespace Infragistics.Win
 		{
 			this.owner = null;
 		}
+
+		public int ItemCount
+		{
+			get { return this.valueListItems.Count; }
+		}
+
+		public string GetText(int index)
+		{
+			return this.valueListItems[index].DisplayText;
+		}
 	}
 }

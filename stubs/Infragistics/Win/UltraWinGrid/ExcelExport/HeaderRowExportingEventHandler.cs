@@ -1,0 +1,5 @@
+// Stand-in for the vendor control library (not its code): the handler of an Excel exporter event.
+namespace Infragistics.Win.UltraWinGrid.ExcelExport
+{
+	public delegate void HeaderRowExportingEventHandler(object sender, HeaderRowExportingEventArgs e);
+}
