@@ -450,7 +450,7 @@ namespace Appeareances
 			// it; for example C:\App\bin\Debug\App.exe gives C:\App\images\. A shallower tree
 			// makes a Parent null and this throws.
 			System.IO.DirectoryInfo root = new System.IO.DirectoryInfo(System.Windows.Forms.Application.ExecutablePath);  
-			string path = root.Parent.Parent.Parent.FullName.ToString()+"\\images\\";
+			string path = root.Parent.Parent.Parent.FullName.ToString()+System.IO.Path.DirectorySeparatorChar+"images"+System.IO.Path.DirectorySeparatorChar;
 			// The bitmap is read from disk on every load; a missing BlueSquare.bmp throws here and
 			// stops the rest of the handler.
 			ultraOptionSet5.Items[3].Appearance.Image=new Bitmap(path+"BlueSquare.bmp");

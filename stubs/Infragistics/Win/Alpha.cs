@@ -4,6 +4,8 @@ namespace Infragistics.Win
     public enum Alpha
     {
         Default,
-        Transparent
+        Transparent,
+        UseAlphaLevel,
+        Opaque
     }
 }

@@ -5,6 +5,26 @@ namespace Infragistics.Win
 {
     public class Appearance : AppearanceBase
     {
+        public Appearance()
+        {
+        }
+
+        public Appearance(string key)
+        {
+            this.Key = key;
+        }
+
+        public string Key { get; set; }
+        public short AlphaLevel { get; set; }
+        public Alpha BackColorAlpha { get; set; }
+        public Alpha ForegroundAlpha { get; set; }
+        public Alpha ThemedElementAlpha { get; set; }
+        public Alpha ImageAlpha { get; set; }
+        public Alpha ImageBackgroundAlpha { get; set; }
+        public BackHatchStyle BackHatchStyle { get; set; }
+        public System.Windows.Forms.Cursor Cursor { get; set; }
+        public ImageBackgroundOrigin ImageBackgroundOrigin { get; set; }
+        public Color BorderColor3DBase { get; set; }
         public Color BackColor { get; set; }
         public Color BorderColor { get; set; }
         public Alpha BorderAlpha { get; set; }

@@ -4,6 +4,7 @@ namespace Infragistics.Win
 	public enum BackHatchStyle
 	{
 		Default,
-		None
+		None,
+		Cross
 	}
 }

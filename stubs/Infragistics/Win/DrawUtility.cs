@@ -25,6 +25,12 @@ namespace Infragistics.Win
 			internal set { screenDpi = value; }
 		}
 
+		// The icon as a bitmap.
+		public static Bitmap IconToBitmap(Icon icon)
+		{
+			return icon.ToBitmap();
+		}
+
 		// Draws the source part of the image into the destination, clipped to the invalid rect,
 		// with the opacity (0-255) applied.
 		public static void DrawImage(Graphics graphics, Image image, short opacity, Rectangle destRect, Rectangle sourceRect,

@@ -7,5 +7,7 @@ namespace Infragistics.Win
 		None,
 		EllipsisCharacter,
 		EllipsisWord,
+		Character,
+		Word,
 	}
 }

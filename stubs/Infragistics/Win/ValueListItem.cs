@@ -3,6 +3,12 @@ namespace Infragistics.Win
 {
 	public class ValueListItem
 	{
+		private Appearance appearance;
+
+		public ValueListItem()
+		{
+		}
+
 		public ValueListItem(object dataValue, string displayText)
 		{
 			this.DataValue = dataValue;
@@ -11,5 +17,15 @@ namespace Infragistics.Win
 
 		public object DataValue { get; set; }
 		public string DisplayText { get; set; }
+		public string ForceApplyResources { get; set; }
+		/// <summary>Whether the item is the checked one of an option set.</summary>
+		public System.Windows.Forms.CheckState CheckState { get; set; }
+
+		/// <summary>The item's appearance, made on first use.</summary>
+		public Appearance Appearance
+		{
+			get { return this.appearance ?? (this.appearance = new Appearance()); }
+			set { this.appearance = value; }
+		}
 	}
 }

@@ -11,6 +11,24 @@ namespace Infragistics.Win
 			return this.Add(displayText, displayText);
 		}
 
+		public void AddRange(ValueListItem[] items)
+		{
+			foreach (ValueListItem item in items)
+				this.Add(item);
+		}
+
+		/// <summary>Removes the item at the index.</summary>
+		public void Remove(int index)
+		{
+			this.RemoveAt(index);
+		}
+
+		/// <summary>Adds an item showing its data value's text.</summary>
+		public ValueListItem Add(object dataValue)
+		{
+			return this.Add(dataValue, dataValue == null ? null : dataValue.ToString());
+		}
+
 		public ValueListItem Add(object dataValue, string displayText)
 		{
 			ValueListItem item = new ValueListItem(dataValue, displayText);

@@ -25,6 +25,7 @@ namespace Infragistics.Documents.Excel
 
 		public Workbook(WorkbookFormat format)
 		{
+			this.worksheets.Workbook = this;
 			this.CurrentFormat = format;
 		}
 

@@ -17,6 +17,34 @@ namespace Infragistics.Documents.Excel
 			get { return this.rows; }
 		}
 
+		private Infragistics.Documents.Excel.Sorting.WorksheetSortSettings sortSettings;
+		private readonly Infragistics.Documents.Excel.Filtering.WorksheetFilterSettings filterSettings = new Infragistics.Documents.Excel.Filtering.WorksheetFilterSettings();
+
+		/// <summary>The workbook the worksheet belongs to.</summary>
+		public Workbook Workbook { get; internal set; }
+
+		public Infragistics.Documents.Excel.Sorting.WorksheetSortSettings SortSettings
+		{
+			get { return this.sortSettings ?? (this.sortSettings = new Infragistics.Documents.Excel.Sorting.WorksheetSortSettings(this)); }
+		}
+
+		public Infragistics.Documents.Excel.Filtering.WorksheetFilterSettings FilterSettings
+		{
+			get { return this.filterSettings; }
+		}
+
+		/// <summary>No conditional formats are kept here.</summary>
+		internal Infragistics.Documents.Excel.ConditionalFormatting.CellConditionalFormat GetCellConditionalFormat(int rowIndex, short columnIndex)
+		{
+			return null;
+		}
+
+		/// <summary>Cells keep no formats here: every cell has the default format.</summary>
+		internal WorksheetCellFormatData GetCellFormatElementReadOnly(WorksheetRow row, short columnIndex)
+		{
+			return new WorksheetCellFormatData();
+		}
+
 		public WorksheetDisplayOptions DisplayOptions { get; } = new WorksheetDisplayOptions();
 		public DataValidationRuleCollection DataValidationRules { get; } = new DataValidationRuleCollection();
 	}

@@ -3,5 +3,19 @@ namespace Infragistics.Documents.Excel
 {
 	public class WorksheetCellFormatData
 	{
+		private CellFill fillResolved = CellFill.NoColor;
+		private WorkbookColorInfo fontColorInfoResolved = WorkbookColorInfo.Automatic;
+
+		public CellFill FillResolved
+		{
+			get { return this.fillResolved; }
+			set { this.fillResolved = value; }
+		}
+
+		public WorkbookColorInfo FontColorInfoResolved
+		{
+			get { return this.fontColorInfoResolved; }
+			set { this.fontColorInfoResolved = value; }
+		}
 	}
 }

@@ -29,9 +29,12 @@ namespace Infragistics.Documents.Excel
 			}
 		}
 
+		/// <summary>The workbook that owns the worksheets.</summary>
+		internal Workbook Workbook { get; set; }
+
 		public Worksheet Add(string name)
 		{
-			Worksheet worksheet = new Worksheet(name);
+			Worksheet worksheet = new Worksheet(name) { Workbook = this.Workbook };
 			this.worksheets.Add(worksheet);
 			return worksheet;
 		}

@@ -15,6 +15,11 @@ namespace Infragistics.Documents.Excel
 		}
 
 		public Worksheet Worksheet { get; private set; }
+
+		public WorksheetRegionAddress Address
+		{
+			get { return new WorksheetRegionAddress(this.FirstRow, this.LastRow, this.FirstColumn, this.LastColumn); }
+		}
 		/// <summary>Zero-based.</summary>
 		public int FirstRow { get; private set; }
 		public int FirstColumn { get; private set; }

@@ -19,6 +19,13 @@ namespace Infragistics.Documents.Excel
 			}
 		}
 
+		/// <summary>The row, or null when it has not been made.</summary>
+		public WorksheetRow GetIfCreated(int index)
+		{
+			WorksheetRow row;
+			return this.rows.TryGetValue(index, out row) ? row : null;
+		}
+
 		public IEnumerator<WorksheetRow> GetEnumerator()
 		{
 			return this.rows.Values.GetEnumerator();

@@ -4,5 +4,7 @@ namespace Infragistics.Documents.Word
 	public class ParagraphProperties
 	{
 		public ParagraphAlignment? Alignment { get; set; }
+		/// <summary>The bullet or numbering level the paragraph belongs to (null: none).</summary>
+		public BulletLevelProperties BulletLevel { get; set; }
 	}
 }

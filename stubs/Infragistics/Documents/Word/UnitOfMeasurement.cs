@@ -4,6 +4,7 @@ namespace Infragistics.Documents.Word
 	public enum UnitOfMeasurement
 	{
 		Points,
-		Inches
+		Inches,
+		Inch = Inches
 	}
 }

@@ -26,6 +26,7 @@ namespace Infragistics.Documents.Word
 		private W.Paragraph paragraph;
 		private readonly List<KeyValuePair<string, byte[]>> images = new List<KeyValuePair<string, byte[]>>();
 		private bool saved;
+		private readonly List<BulletProperties> bulletProperties = new List<BulletProperties>();
 
 		private WordDocumentWriter(string fileName, Stream stream)
 		{
@@ -128,6 +129,13 @@ namespace Infragistics.Documents.Word
 			return new ParagraphProperties();
 		}
 
+		public BulletProperties CreateBulletProperties()
+		{
+			BulletProperties properties = new BulletProperties();
+			this.bulletProperties.Add(properties);
+			return properties;
+		}
+
 		public InlinePicture CreateInlinePicture(Image image)
 		{
 			return new InlinePicture(image);
@@ -147,12 +155,24 @@ namespace Infragistics.Documents.Word
 		{
 			this.VerifyOpen();
 			this.paragraph = new W.Paragraph();
+			W.ParagraphProperties paragraphProperties = new W.ParagraphProperties();
+			if (properties != null && properties.BulletLevel != null)
+			{
+				// A list first used here is written with the others (its number is its place, from 1).
+				if (!this.bulletProperties.Contains(properties.BulletLevel.Owner))
+					this.bulletProperties.Add(properties.BulletLevel.Owner);
+				paragraphProperties.Append(new W.NumberingProperties(
+					new W.NumberingLevelReference { Val = properties.BulletLevel.Level },
+					new W.NumberingId { Val = this.bulletProperties.IndexOf(properties.BulletLevel.Owner) + 1 }));
+			}
 			if (properties != null && properties.Alignment != null)
 			{
 				W.JustificationValues justification = properties.Alignment == ParagraphAlignment.Center ? W.JustificationValues.Center
 					: properties.Alignment == ParagraphAlignment.Right ? W.JustificationValues.Right : W.JustificationValues.Left;
-				this.paragraph.Append(new W.ParagraphProperties(new W.Justification { Val = justification }));
+				paragraphProperties.Append(new W.Justification { Val = justification });
 			}
+			if (paragraphProperties.HasChildren)
+				this.paragraph.Append(paragraphProperties);
 			this.Container.Append(this.paragraph);
 		}
 
@@ -416,9 +436,49 @@ namespace Infragistics.Documents.Word
 					using (MemoryStream data = new MemoryStream(image.Value))
 						imagePart.FeedData(data);
 				}
+				if (this.bulletProperties.Count > 0)
+					mainPart.AddNewPart<NumberingDefinitionsPart>().Numbering = this.CreateNumbering();
 				mainPart.Document = new W.Document(this.body);
 				mainPart.Document.Save();
 			}
+		}
+
+		/// <summary>The list definitions: each level's number format, text (bullet text or "%n."), symbol font and indent
+		/// (a quarter inch per level, shifted by the level's Indent).</summary>
+		private W.Numbering CreateNumbering()
+		{
+			W.Numbering numbering = new W.Numbering();
+			for (int i = 0; i < this.bulletProperties.Count; i++)
+			{
+				W.AbstractNum abstractNum = new W.AbstractNum(new W.MultiLevelType { Val = W.MultiLevelValues.HybridMultilevel }) { AbstractNumberId = i };
+				foreach (BulletLevelProperties level in this.bulletProperties[i].Levels)
+				{
+					bool bullet = level.NumberingStyle == AutomaticNumberingStyle.Bullet;
+					W.NumberFormatValues format = bullet ? W.NumberFormatValues.Bullet
+						: level.NumberingStyle == AutomaticNumberingStyle.LowerLetter ? W.NumberFormatValues.LowerLetter
+						: level.NumberingStyle == AutomaticNumberingStyle.UpperLetter ? W.NumberFormatValues.UpperLetter
+						: level.NumberingStyle == AutomaticNumberingStyle.LowerRoman ? W.NumberFormatValues.LowerRoman
+						: level.NumberingStyle == AutomaticNumberingStyle.UpperRoman ? W.NumberFormatValues.UpperRoman
+						: W.NumberFormatValues.Decimal;
+					W.Level wordLevel = new W.Level(
+						new W.StartNumberingValue { Val = 1 },
+						new W.NumberingFormat { Val = format },
+						new W.LevelText { Val = bullet ? (level.BulletText ?? "\u2022") : "%" + (level.Level + 1) + "." },
+						new W.LevelJustification { Val = W.LevelJustificationValues.Left },
+						new W.PreviousParagraphProperties(new W.Indentation
+						{
+							Left = (360 * (level.Level + 1) + this.ToTwips(level.Indent)).ToString(),
+							Hanging = "360"
+						})) { LevelIndex = level.Level };
+					if (!string.IsNullOrEmpty(level.Font.Name))
+						wordLevel.Append(new W.NumberingSymbolRunProperties(new W.RunFonts { Ascii = level.Font.Name, HighAnsi = level.Font.Name, ComplexScript = level.Font.Name }));
+					abstractNum.Append(wordLevel);
+				}
+				numbering.Append(abstractNum);
+			}
+			for (int i = 0; i < this.bulletProperties.Count; i++)
+				numbering.Append(new W.NumberingInstance(new W.AbstractNumId { Val = i }) { NumberID = i + 1 });
+			return numbering;
 		}
 
 		public void Dispose()

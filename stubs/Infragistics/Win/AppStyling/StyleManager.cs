@@ -8,5 +8,9 @@ namespace Infragistics.Win.AppStyling
         public static void Load(Stream stream)
         {
         }
+
+        public static void Load(string fileName)
+        {
+        }
     }
 }

@@ -59,5 +59,10 @@ namespace Infragistics.Win.UltraWinGrid
 
 		internal UltraGridBand Band { get; set; }
 		public bool Exists(string key) { foreach (UltraGridColumn column in this.columns) if (column.Key == key) return true; return false; }
+
+		public UltraGridColumn this[int index]
+		{
+			get { return this.columns[index]; }
+		}
 	}
 }

@@ -1,7 +1,10 @@
-// Stand-in for the vendor control library (not its code): a data grid: binds to a list (columns from its fields, one row per item, child bands from list fields) and raises its layout, row, selection, activation and error events.
+// Stand-in for the vendor control library (not its code): a data grid: binds to a list (columns from its fields, one row per item, child bands from list fields) and raises its layout, row, selection, activation and error events; drawn plainly as text lines of its rows, a click activates and selects.
 using System;
 using System.Collections;
+using System.Collections.Generic;
 using System.ComponentModel;
+using System.Drawing;
+using System.Linq;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinGrid
@@ -30,6 +33,13 @@ namespace Infragistics.Win.UltraWinGrid
 		public event InitializeRowEventHandler InitializeRow;
 		public event AfterSelectChangeEventHandler AfterSelectChange;
 		public event CellEventHandler ClickCellButton;
+		public event CellEventHandler AfterCellUpdate;
+
+		internal void OnAfterCellUpdate(CellEventArgs e)
+		{
+			if (this.AfterCellUpdate != null)
+				this.AfterCellUpdate(this, e);
+		}
 
 		private readonly Selected selected;
 		private UltraGridRow activeRow;
@@ -66,6 +76,7 @@ namespace Infragistics.Win.UltraWinGrid
 
 		internal void OnAfterSelectChange(AfterSelectChangeEventArgs e)
 		{
+			this.Invalidate();
 			if (this.AfterSelectChange != null)
 				this.AfterSelectChange(this, e);
 		}
@@ -114,6 +125,7 @@ namespace Infragistics.Win.UltraWinGrid
 			this.selected.Cells.Reset();
 			this.activeRow = null;
 			this.InitializeRows(this.rows);
+			this.Invalidate();
 		}
 
 		public UltraGridLayout DisplayLayout
@@ -218,6 +230,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (this.InitializeLayout != null)
 				this.InitializeLayout(this, new InitializeLayoutEventArgs(this.displayLayout));
 			this.InitializeRows(this.rows);
+			this.Invalidate();
 		}
 
 		/// <summary>Set by the grid when an editor took the last key press; cleared when a header edit ends.</summary>
@@ -361,6 +374,166 @@ namespace Infragistics.Win.UltraWinGrid
 		public SummarySettings GetSummarySettingsFromPrintSummarySettings(SummarySettings printSummarySettings)
 		{
 			return printSummarySettings;
+		}
+
+		// Plain drawing: one text line of fixed height per shown row (an expanded row's child rows
+		// follow it, indented by band), its shown cells side by side sharing the width; a line of
+		// column captions above the rows of a band that shows column headers. The mouse wheel
+		// scrolls.
+		private const int BandIndent = 16;
+		private int scrollOffset;
+
+		private int LineHeight
+		{
+			get { return this.Font.Height + 6; }
+		}
+
+		/// <summary>The lines shown, top to bottom: a RowsCollection stands for the caption line of its band, an UltraGridRow for a row.</summary>
+		private List<object> GetLines()
+		{
+			List<object> lines = new List<object>();
+			AddLines(this.rows, lines);
+			this.scrollOffset = Math.Max(0, Math.Min(this.scrollOffset, lines.Count * this.LineHeight - this.ClientSize.Height));
+			return lines;
+		}
+
+		private static void AddLines(RowsCollection rows, List<object> lines)
+		{
+			if (rows.Count == 0 || rows.Band.HiddenResolved)
+				return;
+			if (rows.Band.ColHeadersVisible)
+				lines.Add(rows);
+			foreach (UltraGridRow row in rows)
+			{
+				if (row.Hidden)
+					continue;
+				lines.Add(row);
+				if (row.Expanded)
+					foreach (RowsCollection childRows in row.ChildRowsCollections)
+						AddLines(childRows, lines);
+			}
+		}
+
+		/// <summary>The bounds of the band's shown columns (ordered by visible position) on the line at y.</summary>
+		private List<KeyValuePair<UltraGridColumn, Rectangle>> GetCellBounds(UltraGridBand band, int y)
+		{
+			List<UltraGridColumn> columns = band.Columns.Where(c => !c.Hidden).OrderBy(c => c.Header.VisiblePosition).ToList();
+			int indent = band.Depth * BandIndent;
+			int width = columns.Count == 0 ? 0 : Math.Max(0, this.ClientSize.Width - indent) / columns.Count;
+			List<KeyValuePair<UltraGridColumn, Rectangle>> bounds = new List<KeyValuePair<UltraGridColumn, Rectangle>>();
+			for (int i = 0; i < columns.Count; i++)
+				bounds.Add(new KeyValuePair<UltraGridColumn, Rectangle>(columns[i], new Rectangle(indent + i * width, y, width, this.LineHeight)));
+			return bounds;
+		}
+
+		/// <summary>The band's cell select type, else the layout's.</summary>
+		private SelectType GetSelectTypeCell(UltraGridBand band)
+		{
+			return band.Override.SelectTypeCell != SelectType.None ? band.Override.SelectTypeCell : this.displayLayout.Override.SelectTypeCell;
+		}
+
+		/// <summary>The shown cell at the point, or null.</summary>
+		private UltraGridCell GetCellFromPoint(Point point)
+		{
+			List<object> lines = this.GetLines();
+			int index = point.Y + this.scrollOffset < 0 ? -1 : (point.Y + this.scrollOffset) / this.LineHeight;
+			UltraGridRow row = index >= 0 && index < lines.Count ? lines[index] as UltraGridRow : null;
+			if (row == null)
+				return null;
+			foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(row.Band, index * this.LineHeight - this.scrollOffset))
+			{
+				UltraGridCell cell = row.Cells[bounds.Key];
+				if (bounds.Value.Contains(point) && !cell.Hidden)
+					return cell;
+			}
+			return null;
+		}
+
+		protected override void OnPaint(PaintEventArgs e)
+		{
+			base.OnPaint(e);
+			List<object> lines = this.GetLines();
+			TextFormatFlags flags = TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix;
+			for (int i = 0; i < lines.Count; i++)
+			{
+				int y = i * this.LineHeight - this.scrollOffset;
+				if (y + this.LineHeight < 0 || y > this.ClientSize.Height)
+					continue;
+				RowsCollection captionRows = lines[i] as RowsCollection;
+				UltraGridRow row = lines[i] as UltraGridRow;
+				UltraGridBand band = captionRows != null ? captionRows.Band : row.Band;
+				bool rowActive = row != null && row == this.ActiveRow && this.GetSelectTypeCell(band) == SelectType.None;
+				foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(band, y))
+				{
+					Rectangle cellBounds = bounds.Value;
+					Rectangle textBounds = Rectangle.Inflate(cellBounds, -3, 0);
+					if (captionRows != null)
+					{
+						e.Graphics.FillRectangle(SystemBrushes.Control, cellBounds);
+						e.Graphics.DrawRectangle(SystemPens.ControlDark, cellBounds.X, cellBounds.Y, cellBounds.Width - 1, cellBounds.Height - 1);
+						TextRenderer.DrawText(e.Graphics, bounds.Key.Header.Caption, this.Font, textBounds, SystemColors.ControlText, flags);
+						continue;
+					}
+					UltraGridCell cell = row.Cells[bounds.Key];
+					if (cell.Hidden)
+						continue;
+					bool highlighted = rowActive || this.selected.Cells.Contains(cell);
+					if (highlighted)
+						e.Graphics.FillRectangle(SystemBrushes.Highlight, cellBounds);
+					if (bounds.Key.Style == ColumnStyle.Button)
+					{
+						Rectangle button = Rectangle.Inflate(cellBounds, -2, -2);
+						ControlPaint.DrawButton(e.Graphics, button, ButtonState.Normal);
+						Image image = bounds.Key.CellButtonAppearance.Image as Image;
+						if (image != null)
+						{
+							Size size = new Size(Math.Min(image.Width, button.Height - 4), Math.Min(image.Height, button.Height - 4));
+							e.Graphics.DrawImage(image, new Rectangle(button.X + (button.Width - size.Width) / 2, button.Y + (button.Height - size.Height) / 2, size.Width, size.Height));
+						}
+						else
+							TextRenderer.DrawText(e.Graphics, cell.Text, this.Font, button, SystemColors.ControlText, flags | TextFormatFlags.HorizontalCenter);
+						continue;
+					}
+					TextRenderer.DrawText(e.Graphics, cell.Text, this.Font, textBounds, highlighted ? SystemColors.HighlightText : this.ForeColor, flags);
+				}
+				if (row != null)
+					e.Graphics.DrawLine(SystemPens.ControlLight, band.Depth * BandIndent, y + this.LineHeight - 1, this.ClientSize.Width, y + this.LineHeight - 1);
+			}
+		}
+
+		/// <summary>A left press on a cell makes its row and the cell active, selects the cell where its band selects single cells (raising AfterSelectChange) and raises ClickCellButton for a button column.</summary>
+		protected override void OnMouseDown(MouseEventArgs e)
+		{
+			this.Focus();
+			UltraGridCell cell = e.Button == MouseButtons.Left ? this.GetCellFromPoint(e.Location) : null;
+			if (cell != null)
+			{
+				this.ActiveRow = cell.Row;
+				this.ActiveCell = cell;
+				if (this.GetSelectTypeCell(cell.Band) == SelectType.Single && !(this.selected.Cells.Count == 1 && this.selected.Cells[0] == cell))
+				{
+					this.selected.Cells.Reset();
+					this.selected.Cells.Add(cell);
+				}
+				if (cell.Column.Style == ColumnStyle.Button && this.ClickCellButton != null)
+					this.ClickCellButton(this, new CellEventArgs(cell));
+				this.Invalidate();
+			}
+			base.OnMouseDown(e);
+		}
+
+		protected override void OnMouseWheel(MouseEventArgs e)
+		{
+			base.OnMouseWheel(e);
+			this.scrollOffset -= Math.Sign(e.Delta) * 3 * this.LineHeight;
+			this.GetLines();
+			this.Invalidate();
+		}
+
+		protected override void OnResize(EventArgs e)
+		{
+			base.OnResize(e);
+			this.Invalidate();
 		}
 	}
 }

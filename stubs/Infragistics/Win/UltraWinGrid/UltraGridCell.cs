@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a grid cell: its value is the column's field of the row's list object (shown through the column's value list); a value the field refuses raises the grid's Error event.
+// Stand-in for the vendor control library (not its code): a grid cell: its value is the column's field of the row's list object (shown through the column's value list); a value the field refuses raises the grid's Error event, one it takes raises AfterCellUpdate.
 using System;
 
 namespace Infragistics.Win.UltraWinGrid
@@ -42,7 +42,9 @@ namespace Infragistics.Win.UltraWinGrid
 					this.Row.Grid.OnError(e);
 					if (!e.Cancel)
 						throw;
+					return;
 				}
+				this.Row.Grid.OnAfterCellUpdate(new CellEventArgs(this));
 			}
 		}
 

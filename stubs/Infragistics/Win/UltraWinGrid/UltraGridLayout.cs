@@ -54,6 +54,7 @@ namespace Infragistics.Win.UltraWinGrid
 		internal UltraGridBase grid;
 		/// <summary>A plain stand-in: columns keep their widths.</summary>
 		public void PerformAutoResizeColumns(bool sizeHiddenColumns, PerformAutoSizeType autoSizeType, AutoResizeColumnWidthOptions columnAutoSizeOptions) { }
+		public void PerformAutoResizeColumns(bool sizeHiddenColumns, PerformAutoSizeType autoSizeType) { }
 
 		/// <summary>True for a copy of a layout made for printing or exporting; the stand-in grids export their display layout itself.</summary>
 		public bool IsExportLayout { get; internal set; }

@@ -1,5 +1,6 @@
-// Stand-in for the vendor control library (not its code): a control that shows tiles in captioned groups (plain control, no tile drawing).
+// Stand-in for the vendor control library (not its code): a control that shows tiles in captioned groups (drawn plainly: group captions and tile boxes with their text; a click raises TileClick).
 using System;
+using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
 using System.Globalization;
@@ -150,6 +151,167 @@ namespace Infragistics.Win.UltraWinLiveTileView
 		{
 			if (this.GroupEnteringEditMode != null)
 				this.GroupEnteringEditMode(this, e);
+		}
+
+		// Plain drawing: each group's caption on a line, then its tiles as boxes of one fixed size
+		// (title and further text lines) flowing left to right; the mouse wheel scrolls.
+		private const int TilePadding = 8;
+		private int scrollOffset;
+
+		private int TileWidth
+		{
+			get { return 16 * this.Font.Height; }
+		}
+
+		private int TileHeight
+		{
+			get { return 5 * this.Font.Height + TilePadding; }
+		}
+
+		/// <summary>The bounds of each group caption (key TileGroup) and tile (key TileBase) in client coordinates.</summary>
+		private List<KeyValuePair<object, Rectangle>> GetItemBounds(out int contentHeight)
+		{
+			List<KeyValuePair<object, Rectangle>> items = new List<KeyValuePair<object, Rectangle>>();
+			int width = Math.Max(this.ClientSize.Width - 2 * TilePadding, this.TileWidth);
+			int y = TilePadding - this.scrollOffset;
+			foreach (TileGroup group in this.Groups)
+			{
+				int captionHeight = this.Font.Height + TilePadding;
+				items.Add(new KeyValuePair<object, Rectangle>(group, new Rectangle(TilePadding, y, width, captionHeight)));
+				y += captionHeight;
+				int x = TilePadding;
+				foreach (TileBase tile in group.Tiles)
+				{
+					if (x > TilePadding && x + this.TileWidth > TilePadding + width)
+					{
+						x = TilePadding;
+						y += this.TileHeight + TilePadding;
+					}
+					items.Add(new KeyValuePair<object, Rectangle>(tile, new Rectangle(x, y, this.TileWidth, this.TileHeight)));
+					x += this.TileWidth + TilePadding;
+				}
+				if (group.Tiles.Count > 0)
+					y += this.TileHeight + TilePadding;
+				y += TilePadding;
+			}
+			contentHeight = y + this.scrollOffset;
+			int maximum = Math.Max(0, contentHeight - this.ClientSize.Height);
+			if (this.scrollOffset > maximum)
+			{
+				this.scrollOffset = maximum;
+				return this.GetItemBounds(out contentHeight);
+			}
+			return items;
+		}
+
+		/// <summary>The texts a tile shows: a static tile's text, else the text elements of a live tile's first frame (its size's frames first); the key when there are none.</summary>
+		private static List<string> GetTileTexts(TileBase tile)
+		{
+			List<string> texts = new List<string>();
+			StaticTile staticTile = tile as StaticTile;
+			if (staticTile != null && !string.IsNullOrEmpty(staticTile.DefaultView.Text))
+				texts.Add(staticTile.DefaultView.Text);
+			LiveTile liveTile = tile as LiveTile;
+			if (liveTile != null)
+			{
+				LiveTileView view = liveTile.DefaultView;
+				foreach (IFramesCollection frames in new IFramesCollection[] { view.CurrentFrames, view.LargeFrames, view.WideFrames, view.MediumFrames })
+				{
+					LiveTileContentBase content = frames != null ? frames.GetContent(0) : null;
+					if (content == null)
+						continue;
+					foreach (LiveTileContentElementBase element in content.Elements)
+					{
+						LiveTileContentTextElement textElement = element as LiveTileContentTextElement;
+						if (textElement != null && !string.IsNullOrEmpty(textElement.Text))
+							texts.Add(textElement.Text);
+					}
+					if (texts.Count > 0)
+						break;
+				}
+			}
+			if (texts.Count == 0)
+				texts.Add(tile.Key ?? string.Empty);
+			return texts;
+		}
+
+		/// <summary>The tile at the point, or null.</summary>
+		private TileBase GetTileFromPoint(Point point)
+		{
+			int contentHeight;
+			foreach (KeyValuePair<object, Rectangle> item in this.GetItemBounds(out contentHeight))
+			{
+				if (item.Key is TileBase && item.Value.Contains(point))
+					return (TileBase)item.Key;
+			}
+			return null;
+		}
+
+		protected override void OnPaint(PaintEventArgs e)
+		{
+			base.OnPaint(e);
+			int contentHeight;
+			using (Font titleFont = new Font(this.Font, FontStyle.Bold))
+			{
+				foreach (KeyValuePair<object, Rectangle> item in this.GetItemBounds(out contentHeight))
+				{
+					Rectangle bounds = item.Value;
+					if (bounds.Bottom < 0 || bounds.Top > this.ClientSize.Height)
+						continue;
+					TileGroup group = item.Key as TileGroup;
+					if (group != null)
+					{
+						TextRenderer.DrawText(e.Graphics, group.Text ?? group.Key, titleFont, bounds, this.ForeColor, TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix);
+						continue;
+					}
+					TileBase tile = (TileBase)item.Key;
+					bool selected = this.selectedTiles.Contains(tile);
+					Color textColor = selected ? SystemColors.HighlightText : SystemColors.WindowText;
+					e.Graphics.FillRectangle(selected ? SystemBrushes.Highlight : SystemBrushes.Window, bounds);
+					e.Graphics.DrawRectangle(SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
+					List<string> texts = GetTileTexts(tile);
+					Rectangle textBounds = Rectangle.Inflate(bounds, -TilePadding / 2, -TilePadding / 2);
+					Rectangle titleBounds = new Rectangle(textBounds.X, textBounds.Y, textBounds.Width, this.Font.Height + 2);
+					TextRenderer.DrawText(e.Graphics, texts[0], titleFont, titleBounds, textColor, TextFormatFlags.Left | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix);
+					if (texts.Count > 1)
+					{
+						Rectangle detailBounds = Rectangle.FromLTRB(textBounds.Left, titleBounds.Bottom + 2, textBounds.Right, textBounds.Bottom);
+						TextRenderer.DrawText(e.Graphics, string.Join(Environment.NewLine, texts.GetRange(1, texts.Count - 1)), this.Font, detailBounds, textColor, TextFormatFlags.Left | TextFormatFlags.WordBreak | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix);
+					}
+				}
+			}
+		}
+
+		protected override void OnMouseDown(MouseEventArgs e)
+		{
+			this.Focus();
+			base.OnMouseDown(e);
+		}
+
+		/// <summary>A left click on a tile raises TileClick for it.</summary>
+		protected override void OnMouseClick(MouseEventArgs e)
+		{
+			base.OnMouseClick(e);
+			if (e.Button != MouseButtons.Left)
+				return;
+			TileBase tile = this.GetTileFromPoint(e.Location);
+			if (tile != null)
+				this.OnTileClick(new TileClickEventArgs(tile));
+		}
+
+		protected override void OnMouseWheel(MouseEventArgs e)
+		{
+			base.OnMouseWheel(e);
+			int contentHeight;
+			this.scrollOffset = Math.Max(0, this.scrollOffset - Math.Sign(e.Delta) * 3 * this.Font.Height);
+			this.GetItemBounds(out contentHeight);
+			this.Invalidate();
+		}
+
+		protected override void OnResize(EventArgs e)
+		{
+			base.OnResize(e);
+			this.Invalidate();
 		}
 	}
 }

@@ -8,5 +8,8 @@ namespace Infragistics.Win.UltraWinToolbars
         ToolbarsOnly,
         Caption,
         StandardMdiChildrenNonMaximized,
+        Aero,
+        RoundedFixedSizeThinBorder,
+        MDIParentAlwaysContained,
     }
 }

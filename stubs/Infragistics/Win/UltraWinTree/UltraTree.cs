@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a tree of nodes (plain control, no node drawing); cut/copy/paste and XML save/load of its nodes.
+// Stand-in for the vendor control library (not its code): a tree of nodes (drawn plainly as indented lines with expansion and check boxes; the mouse expands, checks, selects and starts drags); cut/copy/paste and XML save/load of its nodes.
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
@@ -94,9 +94,16 @@ namespace Infragistics.Win.UltraWinTree
 		{
 		}
 
-		/// <summary>Nodes have no on-screen layout here, so no point is over a node.</summary>
+		/// <summary>The shown node whose line holds the point, or null.</summary>
 		public UltraTreeNode GetNodeFromPoint(int x, int y)
 		{
+			if (x < 0 || x >= this.ClientSize.Width)
+				return null;
+			foreach (UltraTreeNode node in this.GetVisibleNodes())
+			{
+				if (y >= node.Bounds.Top && y < node.Bounds.Bottom)
+					return node;
+			}
 			return null;
 		}
 
@@ -291,6 +298,180 @@ namespace Infragistics.Win.UltraWinTree
 		internal Size AdjustForTouchMode(Size size)
 		{
 			return size;
+		}
+
+		// Plain drawing: the shown nodes as indented text lines of one fixed height, each with an
+		// expansion box when it has child nodes and a check box once it has a check state; the
+		// mouse wheel scrolls.
+		private const int NodeIndent = 16;
+		private int scrollOffset;
+		private UltraTreeNode dragNode;
+		private Point dragStart;
+
+		private int NodeHeight
+		{
+			get { return this.Font.Height + 4; }
+		}
+
+		/// <summary>The root nodes and the children of expanded nodes, top to bottom; each one's Bounds is set to its line.</summary>
+		private List<UltraTreeNode> GetVisibleNodes()
+		{
+			List<UltraTreeNode> visible = new List<UltraTreeNode>();
+			AddVisibleNodes(this.nodes, visible);
+			this.scrollOffset = Math.Max(0, Math.Min(this.scrollOffset, visible.Count * this.NodeHeight - this.ClientSize.Height));
+			for (int i = 0; i < visible.Count; i++)
+			{
+				int indent = visible[i].Level * NodeIndent;
+				visible[i].Bounds = new Rectangle(indent, i * this.NodeHeight - this.scrollOffset, Math.Max(0, this.ClientSize.Width - indent), this.NodeHeight);
+			}
+			return visible;
+		}
+
+		private static void AddVisibleNodes(TreeNodesCollection nodes, List<UltraTreeNode> visible)
+		{
+			foreach (UltraTreeNode node in nodes)
+			{
+				visible.Add(node);
+				if (node.Expanded && node.HasNodes)
+					AddVisibleNodes(node.Nodes, visible);
+			}
+		}
+
+		private static Rectangle GetExpansionBounds(UltraTreeNode node)
+		{
+			Rectangle line = node.Bounds;
+			return node.HasNodes ? new Rectangle(line.X + 3, line.Y + (line.Height - 9) / 2, 9, 9) : Rectangle.Empty;
+		}
+
+		private static Rectangle GetCheckBoxBounds(UltraTreeNode node)
+		{
+			Rectangle line = node.Bounds;
+			return node.HasCheckedState ? new Rectangle(line.X + NodeIndent, line.Y + (line.Height - 13) / 2, 13, 13) : Rectangle.Empty;
+		}
+
+		/// <summary>The node's own setting, then its level's, then the tree's.</summary>
+		private T ResolveSetting<T>(UltraTreeNode node, Func<Override, T> setting, T defaultValue)
+		{
+			foreach (Override o in new[] { node.HasOverride ? node.Override : null, this.nodeLevelOverrides.Find(node.Level), this.treeOverride })
+			{
+				if (o != null && !Equals(setting(o), defaultValue))
+					return setting(o);
+			}
+			return defaultValue;
+		}
+
+		protected override void OnPaint(PaintEventArgs e)
+		{
+			base.OnPaint(e);
+			foreach (UltraTreeNode node in this.GetVisibleNodes())
+			{
+				Rectangle line = node.Bounds;
+				if (line.Bottom < 0 || line.Top > this.ClientSize.Height)
+					continue;
+				Rectangle expansion = GetExpansionBounds(node);
+				if (!expansion.IsEmpty)
+				{
+					int middleX = expansion.X + expansion.Width / 2, middleY = expansion.Y + expansion.Height / 2;
+					e.Graphics.DrawRectangle(SystemPens.ControlDark, expansion);
+					e.Graphics.DrawLine(SystemPens.ControlText, expansion.Left + 2, middleY, expansion.Right - 2, middleY);
+					if (!node.Expanded)
+						e.Graphics.DrawLine(SystemPens.ControlText, middleX, expansion.Top + 2, middleX, expansion.Bottom - 2);
+				}
+				Rectangle checkBox = GetCheckBoxBounds(node);
+				if (!checkBox.IsEmpty)
+				{
+					if (node.CheckedState == CheckState.Indeterminate)
+						ControlPaint.DrawMixedCheckBox(e.Graphics, checkBox, ButtonState.Checked | ButtonState.Flat);
+					else
+						ControlPaint.DrawCheckBox(e.Graphics, checkBox, (node.CheckedState == CheckState.Checked ? ButtonState.Checked : ButtonState.Normal) | ButtonState.Flat);
+				}
+				int textX = line.X + NodeIndent + (checkBox.IsEmpty ? 0 : checkBox.Width + 3);
+				string text = node.Text ?? string.Empty;
+				Size textSize = TextRenderer.MeasureText(text, this.Font);
+				Rectangle label = new Rectangle(textX, line.Y, Math.Max(0, Math.Min(textSize.Width + 4, this.ClientSize.Width - textX)), line.Height);
+				bool selected = node.Selected;
+				if (selected)
+					e.Graphics.FillRectangle(SystemBrushes.Highlight, label);
+				TextRenderer.DrawText(e.Graphics, text, this.Font, label, selected ? SystemColors.HighlightText : this.ForeColor, TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix);
+			}
+		}
+
+		/// <summary>A left press on an expansion box toggles the node's expansion, on a check box toggles its check; elsewhere on a node it selects it (unless its selection type is None), makes it active and may start a drag.</summary>
+		protected override void OnMouseDown(MouseEventArgs e)
+		{
+			this.Focus();
+			this.dragNode = null;
+			UltraTreeNode node = this.GetNodeFromPoint(e.X, e.Y);
+			if (node != null && e.Button == MouseButtons.Left)
+			{
+				if (GetExpansionBounds(node).Contains(e.Location))
+				{
+					node.Expanded = !node.Expanded;
+					this.Invalidate();
+				}
+				else if (GetCheckBoxBounds(node).Contains(e.Location))
+				{
+					node.CheckedState = node.CheckedState == CheckState.Checked ? CheckState.Unchecked : CheckState.Checked;
+				}
+				else
+				{
+					if (this.ResolveSetting(node, o => o.SelectionType, SelectType.Default) != SelectType.None)
+						node.Selected = true;
+					this.ActiveNode = node;
+					this.dragNode = node;
+					this.dragStart = e.Location;
+				}
+			}
+			base.OnMouseDown(e);
+		}
+
+		/// <summary>Moving a pressed selected node further than the drag size raises SelectionDragStart.</summary>
+		protected override void OnMouseMove(MouseEventArgs e)
+		{
+			base.OnMouseMove(e);
+			if (this.dragNode == null || e.Button != MouseButtons.Left)
+				return;
+			Size dragSize = SystemInformation.DragSize;
+			if (Math.Abs(e.X - this.dragStart.X) <= dragSize.Width / 2 && Math.Abs(e.Y - this.dragStart.Y) <= dragSize.Height / 2)
+				return;
+			UltraTreeNode node = this.dragNode;
+			this.dragNode = null;
+			if (node.Selected)
+				this.OnSelectionDragStart(EventArgs.Empty);
+		}
+
+		protected override void OnMouseUp(MouseEventArgs e)
+		{
+			this.dragNode = null;
+			base.OnMouseUp(e);
+		}
+
+		/// <summary>A double click on a node's line toggles its expansion unless its double click action is None.</summary>
+		protected override void OnMouseDoubleClick(MouseEventArgs e)
+		{
+			base.OnMouseDoubleClick(e);
+			UltraTreeNode node = this.GetNodeFromPoint(e.X, e.Y);
+			if (node == null || !node.HasNodes || e.Button != MouseButtons.Left || GetExpansionBounds(node).Contains(e.Location) || GetCheckBoxBounds(node).Contains(e.Location))
+				return;
+			if (this.ResolveSetting(node, o => o.NodeDoubleClickAction, NodeDoubleClickAction.Default) != NodeDoubleClickAction.None)
+			{
+				node.Expanded = !node.Expanded;
+				this.Invalidate();
+			}
+		}
+
+		protected override void OnMouseWheel(MouseEventArgs e)
+		{
+			base.OnMouseWheel(e);
+			this.scrollOffset -= Math.Sign(e.Delta) * 3 * this.NodeHeight;
+			this.GetVisibleNodes();
+			this.Invalidate();
+		}
+
+		protected override void OnResize(EventArgs e)
+		{
+			base.OnResize(e);
+			this.Invalidate();
 		}
 	}
 }

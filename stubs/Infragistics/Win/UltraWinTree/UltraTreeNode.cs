@@ -118,9 +118,13 @@ namespace Infragistics.Win.UltraWinTree
 			}
 		}
 
+		/// <summary>True once a check state was set on the node (or carried to it); the tree then draws its check box.</summary>
+		internal bool HasCheckedState { get; private set; }
+
 		private void SetCheckedState(CheckState value, List<UltraTreeNode> affected)
 		{
 			this.checkedState = value;
+			this.HasCheckedState = true;
 			if (value == CheckState.Indeterminate || this.nodes == null)
 				return;
 

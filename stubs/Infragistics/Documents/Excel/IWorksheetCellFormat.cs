@@ -1,0 +1,10 @@
+// Stand-in for the vendor control library (not its code): the format settings of a cell.
+namespace Infragistics.Documents.Excel
+{
+	public interface IWorksheetCellFormat
+	{
+		CellFill Fill { get; }
+
+		IWorkbookFont Font { get; }
+	}
+}

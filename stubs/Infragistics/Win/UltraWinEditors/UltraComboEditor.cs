@@ -1,0 +1,127 @@
+// Stand-in for the vendor control library (not its code): a combo editor whose list holds value list items (a combo box).
+using System;
+using System.Collections;
+using System.ComponentModel;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinEditors
+{
+	/// <summary>
+	/// The items are value list items; picking one (by index, value, text or from the drop-down) selects it and
+	/// raises ValueChanged and SelectionChanged. A data source fills the items with its elements.
+	/// </summary>
+	public class UltraComboEditor : ComboBox, ISupportInitialize
+	{
+		private readonly ValueListItemsCollection items = new ValueListItemsCollection();
+		private int selectedIndex = -1;
+		private object dataSource;
+		private bool syncing;
+
+		public event EventHandler ValueChanged;
+		public event EventHandler SelectionChanged;
+
+		public new ValueListItemsCollection Items
+		{
+			get { return this.items; }
+		}
+
+		public new DropDownStyle DropDownStyle { get; set; }
+
+		public new int SelectedIndex
+		{
+			get { return this.selectedIndex; }
+			set { this.Select(value >= 0 && value < this.items.Count ? value : -1); }
+		}
+
+		public new ValueListItem SelectedItem
+		{
+			get { return this.selectedIndex >= 0 && this.selectedIndex < this.items.Count ? this.items[this.selectedIndex] : null; }
+			set { this.Select(this.items.IndexOf(value)); }
+		}
+
+		/// <summary>The data value of the selected item (null when none is selected).</summary>
+		public object Value
+		{
+			get { return this.SelectedItem == null ? null : this.SelectedItem.DataValue; }
+			set
+			{
+				int index = -1;
+				for (int i = 0; i < this.items.Count && index < 0; i++)
+					if (object.Equals(this.items[i].DataValue, value))
+						index = i;
+				this.Select(index);
+			}
+		}
+
+		/// <summary>Setting the text selects the item showing that text.</summary>
+		public override string Text
+		{
+			get { return base.Text; }
+			set
+			{
+				int index = -1;
+				for (int i = 0; i < this.items.Count && index < 0; i++)
+					if (string.Equals(this.items[i].DisplayText, value, StringComparison.CurrentCultureIgnoreCase))
+						index = i;
+				if (index >= 0)
+					this.Select(index);
+				else
+					base.Text = value;
+			}
+		}
+
+		/// <summary>The list's elements become the items (data value the element, display text its text).</summary>
+		public new object DataSource
+		{
+			get { return this.dataSource; }
+			set
+			{
+				this.dataSource = value;
+				this.items.Clear();
+				if (value is IEnumerable)
+					foreach (object element in (IEnumerable)value)
+						this.items.Add(element, element == null ? string.Empty : element.ToString());
+				this.Select(-1);
+			}
+		}
+
+		private void Select(int index)
+		{
+			if (index == this.selectedIndex)
+				return;
+			this.selectedIndex = index;
+			base.Text = index < 0 ? string.Empty : this.items[index].DisplayText;
+			if (this.ValueChanged != null)
+				this.ValueChanged(this, EventArgs.Empty);
+			if (this.SelectionChanged != null)
+				this.SelectionChanged(this, EventArgs.Empty);
+		}
+
+		/// <summary>The drop-down shows the items' texts.</summary>
+		protected override void OnDropDown(EventArgs e)
+		{
+			this.syncing = true;
+			base.Items.Clear();
+			foreach (ValueListItem item in this.items)
+				base.Items.Add(item.DisplayText ?? string.Empty);
+			base.SelectedIndex = this.selectedIndex;
+			this.syncing = false;
+			base.OnDropDown(e);
+		}
+
+		protected override void OnSelectionChangeCommitted(EventArgs e)
+		{
+			base.OnSelectionChangeCommitted(e);
+			if (!this.syncing)
+				this.Select(base.SelectedIndex);
+		}
+
+		public void BeginInit()
+		{
+		}
+
+		public void EndInit()
+		{
+		}
+	}
+}
