@@ -1,8 +1,8 @@
 namespace CardView {
     using System.Drawing;
     using System.Windows.Forms;
-    using CardView.Data;
-    using CardView.Properties;
+    using global::CardView.Data;
+    using global::CardView.Properties;
     using Infragistics.Extension;
     using Infragistics.Shared;
     using Infragistics.Win;

@@ -11,6 +11,7 @@ using Infragistics.Win;
 using Infragistics.Win.AppStyling;
 using Infragistics.Win.UltraWinForm;
 using Infragistics.Win.UltraWinGrid;
+using Infragistics.Win.UltraWinEditors;
 using Padding = System.Windows.Forms.Padding;
 
 

@@ -28,11 +28,11 @@ face.PE.StrokeWidth = 5
 scene.Add(face)
 
 
-If Me.PsychologicalState = PsychologicalState.Joy Then
+If Me.PsychologicalState = PsychologicalState.Elation Then
 	facial = New Wedge(renderPoint, 40, 0, 180)
 Else
 	If Me.PsychologicalState = PsychologicalState.Rage Then
-		' These are the same Wedge arguments as Joy, but with start angle 180 instead of 0 and the
+		' These are the same Wedge arguments as Elation, but with start angle 180 instead of 0 and the
 		' center moved 30 down, so the opposite half is drawn.
 		facial = New Wedge(New Point(renderPoint.X, renderPoint.Y + 30), 30, 180, 180)
 	Else

@@ -94,8 +94,8 @@ Public Class MyLayer
 	Public Sub FillSceneGraphLine(ByVal scene As Infragistics.UltraChart.Core.SceneGraph)
 		Dim yAxis As IAdvanceAxis = CType(Grid("Y"), IAdvanceAxis)
 		Dim y2Axis As IAdvanceAxis = CType(Grid("Y2"), IAdvanceAxis)
-		Dim yAxAp As AxisAppearance = CType(CType(Grid("Y"), Axis).GetAppearance(), AxisAppearance)
-		Dim y2AxAp As AxisAppearance = CType(CType(Grid("Y2"), Axis).GetAppearance(), AxisAppearance)
+		Dim yAxAp As AxisAppearance = CType(CType(Grid("Y"), Global.Infragistics.UltraChart.Core.Axis.Axis).GetAppearance(), AxisAppearance)
+		Dim y2AxAp As AxisAppearance = CType(CType(Grid("Y2"), Global.Infragistics.UltraChart.Core.Axis.Axis).GetAppearance(), AxisAppearance)
 		Dim xAxis As IAdvanceAxis = CType(Grid("X"), IAdvanceAxis)
 
 		' With a custom Y2 range, the range limits are copied to Minimum and Maximum so that Map
@@ -140,8 +140,8 @@ Public Class MyLayer
 		Dim xytable2 As Integer = csApp.ColumnY 'Set Y Column
 		Dim yAxis As IAdvanceAxis = CType(Grid("Y"), IAdvanceAxis)
 		Dim y2Axis As IAdvanceAxis = CType(Grid("Y2"), IAdvanceAxis)
-		Dim yAxAp As AxisAppearance = CType(CType(Grid("Y"), Axis).GetAppearance(), AxisAppearance)
-		Dim y2AxAp As AxisAppearance = CType(CType(Grid("Y2"), Axis).GetAppearance(), AxisAppearance)
+		Dim yAxAp As AxisAppearance = CType(CType(Grid("Y"), Global.Infragistics.UltraChart.Core.Axis.Axis).GetAppearance(), AxisAppearance)
+		Dim y2AxAp As AxisAppearance = CType(CType(Grid("Y2"), Global.Infragistics.UltraChart.Core.Axis.Axis).GetAppearance(), AxisAppearance)
 		Dim xAxis As IAdvanceAxis = CType(Grid("X"), IAdvanceAxis)
 
 		'  Enumerate through the scene and look for point sets

@@ -4,7 +4,6 @@ using System.ComponentModel;
 using System.Drawing;
 using Infragistics.Win.UltraWinEditors;
 using System.Windows.Forms;
-using Infragistics.Win.Samples.LocalResources;
 
 
 namespace Infragistics.Win.Samples

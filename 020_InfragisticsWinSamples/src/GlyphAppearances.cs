@@ -2,7 +2,6 @@ using System;
 using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
-using Infragistics.Win.Samples.LocalResources;
 
 namespace Infragistics.Win.Samples
 {

@@ -2,7 +2,6 @@ using System;
 using System.Collections.Generic;
 using Infragistics.Win.UltraWinEditors;
 using System.Windows.Forms;
-using Infragistics.Win.Samples.LocalResources;
 
 namespace Infragistics.Win.Samples
 {

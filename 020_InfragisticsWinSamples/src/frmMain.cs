@@ -8,10 +8,11 @@ using System.Windows.Forms;
 using Infragistics.Win.UltraWinEditors;
 using Infragistics.Win.Samples.Properties;
 using Infragistics.Win.AppStyling;
-using Infragistics.Win.Samples.LocalResources;
 
 namespace Infragistics.Win.Samples
 {
+	using Resources = Infragistics.Win.Samples.Properties.Resources;
+
 	/// <summary>
 	/// Summary description for frmMain.
 	/// </summary>

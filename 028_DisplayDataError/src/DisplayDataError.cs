@@ -11,6 +11,7 @@ using Infragistics.Win.UltraWinGrid;
 using Infragistics.Win.UltraWinEditors;
 using Infragistics.Win.UltraWinToolbars;
 using padr = DisplayDataError.Properties.Resources;
+using DockedPosition = Infragistics.Win.UltraWinForm.DockedPosition;
 
 namespace DisplayDataError
 {

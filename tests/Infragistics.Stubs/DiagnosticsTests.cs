@@ -29,10 +29,30 @@ namespace Infragistics.Stubs.Tests
 			}
 		}
 
+		// Initialize serves only callers signed with the library's own key; the tests begin behind that
+		// check, with the state it stores.
 		private static void Initialize()
 		{
 			UltraLicense license = new UltraLicense(typeof(DiagnosticsTests), new UltraProductInfo { CompanyName = "Acme", UserName = "Ann", Key = "K-1" });
-			ExceptionManager.Initialize("Test App", license);
+			typeof(ExceptionManager).GetField("_applicationName", BindingFlags.Static | BindingFlags.NonPublic).SetValue(null, "Test App");
+			typeof(ExceptionManager).GetField("_license", BindingFlags.Static | BindingFlags.NonPublic).SetValue(null, license);
+			typeof(ExceptionManager).GetField("_initialized", BindingFlags.Static | BindingFlags.NonPublic).SetValue(null, true);
+		}
+
+		// HandleException serves only the library's own callers: its thread-exception handler is one.
+		private static int Handle(Exception e)
+		{
+			MethodInfo onThread = typeof(ExceptionManager).GetMethod("OnThreadException", BindingFlags.Static | BindingFlags.NonPublic);
+			((ThreadExceptionEventHandler)Delegate.CreateDelegate(typeof(ThreadExceptionEventHandler), onThread))(null, new ThreadExceptionEventArgs(e));
+			return 0;
+		}
+
+		[Fact]
+		public void Initialize_RefusesACallerNotSignedWithTheLibrarysKey()
+		{
+			typeof(ExceptionManager).GetField("_license", BindingFlags.Static | BindingFlags.NonPublic).SetValue(null, null);
+			ExceptionManager.Initialize("Other App", new UltraLicense(typeof(DiagnosticsTests), new UltraProductInfo()));
+			Assert.Null(ExceptionManager.License);
 		}
 
 		private static Exception Thrown(string message)
@@ -102,18 +122,17 @@ namespace Infragistics.Stubs.Tests
 		}
 
 		[Fact]
-		public void HandleException_ShowsReportThenDontSendReturnsFalse()
+		public void HandleException_ShowsReportThenDontSend()
 		{
 			Initialize();
 			string reportShown = null;
 
-			bool handled = Drive(() => ExceptionManager.HandleException(Thrown("disk on fire")),
+			Drive(() => Handle(Thrown("disk on fire")),
 				On("ExceptionDialog", f => typeof(Control).GetMethod("OnClick", BindingFlags.Instance | BindingFlags.NonPublic)
 					.Invoke(Find<Control>(f, "lblDisplayErrorReport"), new object[] { EventArgs.Empty })),
 				On("ReportContentsDialog", f => { reportShown = Find<TextBox>(f, "txtReport").Text; f.Close(); }),
 				On("ExceptionDialog", f => Click(f, "cmdDontSend")));
 
-			Assert.False(handled);
 			Assert.Contains("Report Type: Exception", reportShown);
 			Assert.Contains("disk on fire", reportShown);
 			Assert.Null(ExceptionManager.Exception);
@@ -126,11 +145,11 @@ namespace Infragistics.Stubs.Tests
 			ExceptionManager.ReportingMode = ExceptionManager.ReportingModeOptions.DisplayDialogsAutoReportUploadDisabled;
 			string company = null, clipboard = null;
 
-			bool handled = Drive(() =>
+			Drive(() =>
 				{
-					bool r = ExceptionManager.HandleException(Thrown("disk on fire"));
+					Handle(Thrown("disk on fire"));
 					clipboard = Clipboard.GetText();
-					return r;
+					return 0;
 				},
 				On("ExceptionDialog", f => Click(f, "cmdSendErrorReport")),
 				On("OptionalInfoDialog", f =>
@@ -141,7 +160,6 @@ namespace Infragistics.Stubs.Tests
 				}),
 				OnCaption("LM_DisplayReportReady_Title", f => f.Close()));
 
-			Assert.True(handled);
 			Assert.Equal("Acme", company);
 			Assert.Contains("Email: ann@acme.example", clipboard);
 			Assert.Contains("Company Name: Acme", clipboard);
@@ -149,9 +167,12 @@ namespace Infragistics.Stubs.Tests
 		}
 
 		[Fact]
-		public void HandleException_NullOnlyExits()
+		public void HandleException_RefusesACallerOutsideTheLibrary()
 		{
-			Assert.True(Drive(() => ExceptionManager.HandleException(null)));
+			Initialize();
+
+			// A dialog would keep the flow open until Drive gives up.
+			Assert.False(Drive(() => ExceptionManager.HandleException(Thrown("disk on fire"))));
 		}
 
 		[Fact]

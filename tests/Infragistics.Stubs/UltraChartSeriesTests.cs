@@ -23,6 +23,8 @@ namespace Infragistics.Stubs.Tests
 			public int Invalidations;
 			public DataAppearance Data = new DataAppearance();
 
+			public ChartType ChartType { get; set; }
+
 			public void Invalidate(CacheLevel level)
 			{
 				this.Invalidations++;

@@ -8,6 +8,7 @@ using Infragistics.Win.Misc;
 using Infragistics.Win.UltraWinTabControl;
 using Infragistics.Extension;
 using Infragistics.Win.UltraWinEditors;
+using Infragistics.Win.Samples;
 
 namespace CheckBoxOptionSetGlyphs
 {

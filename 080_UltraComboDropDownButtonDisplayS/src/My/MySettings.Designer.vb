@@ -40,3 +40,16 @@ Namespace My
         End Property
     End Class
 End Namespace
+
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module MySettingsProperty
+
+        Friend ReadOnly Property Settings() As Global.UltraCombo_DropDownButtonDisplayStyle.My.MySettings
+            Get
+                Return Global.UltraCombo_DropDownButtonDisplayStyle.My.MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace

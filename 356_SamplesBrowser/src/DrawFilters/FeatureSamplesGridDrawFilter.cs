@@ -5,5 +5,15 @@ namespace SamplesBrowser.DrawFilters
 {
 	internal class FeatureSamplesGridDrawFilter : IUIElementDrawFilter
 	{
+		/// <summary>The filter takes over no drawing phase.</summary>
+		public DrawPhase GetPhasesToFilter(ref UIElementDrawParams drawParams)
+		{
+			return DrawPhase.None;
+		}
+
+		public bool DrawElement(DrawPhase drawPhase, ref UIElementDrawParams drawParams)
+		{
+			return false;
+		}
 	}
 }

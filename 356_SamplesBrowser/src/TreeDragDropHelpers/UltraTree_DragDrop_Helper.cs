@@ -100,5 +100,16 @@ namespace SamplesBrowser.TreeDragDropHelpers
 			this.dropLinePosition = position;
 			this.tree.Invalidate();
 		}
+
+		/// <summary>The stand-in tree draws no drop line, so the helper takes over no drawing phase.</summary>
+		public DrawPhase GetPhasesToFilter(ref UIElementDrawParams drawParams)
+		{
+			return DrawPhase.None;
+		}
+
+		public bool DrawElement(DrawPhase drawPhase, ref UIElementDrawParams drawParams)
+		{
+			return false;
+		}
 	}
 }

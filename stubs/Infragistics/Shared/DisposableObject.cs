@@ -20,12 +20,15 @@ namespace Infragistics.Shared
 		{
 		}
 
-		/// <summary>True when the type's assembly carries the same public key token as this library.</summary>
+		/// <summary>True when the type's assembly carries the same public key token as this library. This stand-in library
+		/// is not signed with the vendor's key, so it shares a key with nothing but itself and the callers' checks stay in force.</summary>
 		public static bool HasSamePublicKey(Type type)
 		{
 			byte[] own = typeof(DisposableObject).Assembly.GetName().GetPublicKeyToken() ?? new byte[0];
+			if (type != null && type.Assembly == typeof(DisposableObject).Assembly)
+				return true;
 			byte[] other = type == null ? null : type.Assembly.GetName().GetPublicKeyToken() ?? new byte[0];
-			return other != null && System.Linq.Enumerable.SequenceEqual(own, other);
+			return other != null && own.Length > 0 && System.Linq.Enumerable.SequenceEqual(own, other);
 		}
 
 		/// <summary>True when the assembly carries the same public key token as this library.</summary>
@@ -39,7 +42,7 @@ namespace Infragistics.Shared
 		{
 			byte[] own = typeof(DisposableObject).Assembly.GetName().GetPublicKeyToken() ?? new byte[0];
 			byte[] other = assemblyName == null ? null : assemblyName.GetPublicKeyToken() ?? new byte[0];
-			return other != null && System.Linq.Enumerable.SequenceEqual(own, other);
+			return other != null && own.Length > 0 && System.Linq.Enumerable.SequenceEqual(own, other);
 		}
 	}
 }

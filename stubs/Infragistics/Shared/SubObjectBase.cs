@@ -10,6 +10,9 @@ namespace Infragistics.Shared
 		protected object tagValue;
 		private SubObjectPropChangeEventHandler subObjectPropChangeHandler;
 
+		/// <summary>Set by designer code after ApplyResources (kept as set).</summary>
+		public string ForceApplyResources { get; set; }
+
 		public object Tag
 		{
 			get { return this.tagValue; }

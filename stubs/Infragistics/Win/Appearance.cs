@@ -14,6 +14,12 @@ namespace Infragistics.Win
             this.Key = key;
         }
 
+        /// <summary>A keyed appearance as the designer writes it; the number is not used by the stand-in.</summary>
+        public Appearance(string key, int id)
+            : this(key)
+        {
+        }
+
         public string Key { get; set; }
         public short AlphaLevel { get; set; }
         public Alpha BackColorAlpha { get; set; }
@@ -28,8 +34,22 @@ namespace Infragistics.Win
         public Color BackColor { get; set; }
         public Color BorderColor { get; set; }
         public Alpha BorderAlpha { get; set; }
-        public object Image { get; set; }
-        public Image ImageBackground { get; set; }
+        private object image;
+        private Image imageBackground;
+
+        /// <summary>An animated image set here starts playing (see AnimatedImageManager).</summary>
+        public object Image
+        {
+            get { return this.image; }
+            set { this.image = value; AnimatedImageManager.Animate(value as Image); }
+        }
+
+        /// <summary>An animated image set here starts playing (see AnimatedImageManager).</summary>
+        public Image ImageBackground
+        {
+            get { return this.imageBackground; }
+            set { this.imageBackground = value; AnimatedImageManager.Animate(value); }
+        }
         public Image ImageBackgroundDisabled { get; set; }
         public Color BackColor2 { get; set; }
         public GradientStyle BackGradientStyle { get; set; }

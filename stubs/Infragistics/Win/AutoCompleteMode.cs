@@ -3,6 +3,7 @@ namespace Infragistics.Win
 {
 	public enum AutoCompleteMode
 	{
-		Suggest
+		Suggest,
+		SuggestAppend,
 	}
 }

@@ -6,5 +6,6 @@ namespace Infragistics.Win
 		CheckBox,
 		RadioButton,
 		Radio,
+		CheckMark,
 	}
 }

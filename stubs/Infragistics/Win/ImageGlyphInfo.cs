@@ -3,7 +3,7 @@ using System.Drawing;
 
 namespace Infragistics.Win
 {
-	public class ImageGlyphInfo
+	public class ImageGlyphInfo : GlyphInfoBase
 	{
 		public ImageGlyphInfo(GlyphType glyphType, Size glyphSize, Bitmap glyphs)
 		{

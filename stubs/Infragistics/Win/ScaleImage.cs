@@ -5,6 +5,8 @@ namespace Infragistics.Win
 	{
 		Never,
 		OnlyWhenNeeded,
-		Always
+		Always,
+		UpOnly,
+		No
 	}
 }

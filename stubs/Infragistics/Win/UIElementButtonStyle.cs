@@ -10,5 +10,6 @@ namespace Infragistics.Win
         FlatBorderless,
         XPThemedHeader,
         Windows7Header,
+        Popup,
     }
 }

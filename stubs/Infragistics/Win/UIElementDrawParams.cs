@@ -5,6 +5,27 @@ namespace Infragistics.Win
 	{
 		public static ImageGlyphInfo CheckBoxGlyphInfo { get; set; }
 
+		/// <summary>The library's own glyph looks (the stand-in draws none of them itself).</summary>
+		private sealed class BuiltInGlyphInfo : GlyphInfoBase
+		{
+			public BuiltInGlyphInfo(string name)
+			{
+				this.name = name;
+			}
+
+			private readonly string name;
+
+			public override string ToString()
+			{
+				return this.name;
+			}
+		}
+
+		public static GlyphInfoBase StandardCheckBoxGlyphInfo { get; } = new BuiltInGlyphInfo("StandardCheckBox");
+		public static GlyphInfoBase StandardRadioButtonGlyphInfo { get; } = new BuiltInGlyphInfo("StandardRadioButton");
+		public static GlyphInfoBase Office2007CheckBoxGlyphInfo { get; } = new BuiltInGlyphInfo("Office2007CheckBox");
+		public static GlyphInfoBase Office2007RadioButtonGlyphInfo { get; } = new BuiltInGlyphInfo("Office2007RadioButton");
+
 		public System.Drawing.Graphics Graphics { get; set; }
 		public System.Drawing.Rectangle ElementDrawingRect { get; set; }
 		public AppearanceData AppearanceData;

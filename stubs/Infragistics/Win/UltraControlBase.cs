@@ -5,6 +5,9 @@ namespace Infragistics.Win
 {
 	public abstract class UltraControlBase : Control
 	{
+		/// <summary>The name of the loaded style library the control takes its styles from.</summary>
+		public string StyleLibraryName { get; set; }
+
 		// Tells the control that the DPI it is shown at has changed; the control repaints.
 		public virtual void NotifyDpiChanged()
 		{

@@ -23,9 +23,21 @@ namespace Infragistics.Win
 			this.RemoveAt(index);
 		}
 
-		/// <summary>Adds an item showing its data value's text.</summary>
+		/// <summary>Adds the item itself (so that an item is not taken for a data value by Add(object)).</summary>
+		public new void Add(ValueListItem item)
+		{
+			base.Add(item);
+		}
+
+		/// <summary>Adds an item showing its data value's text (an item passed in is added as it is).</summary>
 		public ValueListItem Add(object dataValue)
 		{
+			ValueListItem item = dataValue as ValueListItem;
+			if (item != null)
+			{
+				base.Add(item);
+				return item;
+			}
 			return this.Add(dataValue, dataValue == null ? null : dataValue.ToString());
 		}
 

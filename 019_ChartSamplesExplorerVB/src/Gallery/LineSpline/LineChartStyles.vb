@@ -28,7 +28,7 @@ Namespace Gallery.LineSpline
 
 			' The chart is bound here, after the designer has built the three line appearances by
 			' key.
-			Me.ultraChart1.Data.DataSource = Gallery.Config.ChartDataSet._3LinesDataAdapter
+			Me.ultraChart1.Data.DataSource = Config.ChartDataSet._3LinesDataAdapter
 			Me.ultraChart1.Data.DataBind()
 
 			Dim str As String
@@ -171,7 +171,7 @@ Namespace Gallery.LineSpline
 			' Image.FromFile throws if the file is missing. GDI+ keeps the file open for as long
 			' as the image lives.
 			Me.ultraChart1.BackgroundImage = System.Drawing.Image.FromFile( _
-			  Gallery.Config.ImagePath & "/chart_gray_bg.jpg")
+			  Config.ImagePath & "/chart_gray_bg.jpg")
 
 		End Sub
 

@@ -5,7 +5,12 @@ namespace Infragistics.UltraChart.Core
 	{
 		double MapMinimum { get; }
 		double MapMaximum { get; }
+		object Minimum { get; set; }
+		object Maximum { get; set; }
+		double RangeMin { get; }
+		double RangeMax { get; }
 		double Map(object value);
+		object MapInverse(double value);
 		bool ItemVisible(object value);
 	}
 }

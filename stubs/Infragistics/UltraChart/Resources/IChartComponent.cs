@@ -5,6 +5,8 @@ namespace Infragistics.UltraChart.Resources
 {
 	public interface IChartComponent
 	{
+		ChartType ChartType { get; }
+
 		void Invalidate(CacheLevel level);
 
 		object GetChartAppearance(ChartAppearanceTypes type);

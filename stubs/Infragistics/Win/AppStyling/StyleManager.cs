@@ -12,5 +12,10 @@ namespace Infragistics.Win.AppStyling
         public static void Load(string fileName)
         {
         }
+
+        /// <summary>Loads a library under a name (the stand-in applies no styles).</summary>
+        public static void Load(Stream stream, bool applyStyles, string styleLibraryName)
+        {
+        }
     }
 }

@@ -7,5 +7,6 @@ namespace Infragistics.Win.DataVisualization
         public string Label { get; set; }
         public object DataSource { get; set; }
         public double Interval { get; set; }
+        public bool UseClusteringMode { get; set; }
     }
 }

@@ -3,6 +3,7 @@ namespace Infragistics.Win.DataVisualization
 {
     public enum MarkerType
     {
-        None
+        None,
+        Circle
     }
 }

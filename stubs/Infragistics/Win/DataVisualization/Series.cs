@@ -7,5 +7,19 @@ namespace Infragistics.Win.DataVisualization
         public Brush Brush { get; set; }
         public double Thickness { get; set; }
         public bool IsHighlightingEnabled { get; set; }
+        public Brush Outline { get; set; }
+        public bool ShowDefaultTooltip { get; set; }
+        public double AreaFillOpacity { get; set; }
+
+        /// <summary>The brush in use (the one set; the stand-in draws nothing and picks no palette brush).</summary>
+        public Brush ActualBrush
+        {
+            get { return Brush; }
+        }
+
+        public Brush ActualOutline
+        {
+            get { return Outline; }
+        }
     }
 }

@@ -5,6 +5,15 @@ namespace Infragistics.Win.DataVisualization
 {
     public class SolidColorBrush : Brush
     {
+        public SolidColorBrush()
+        {
+        }
+
+        public SolidColorBrush(Color color)
+        {
+            this.Color = color;
+        }
+
         public Color Color { get; set; }
     }
 }

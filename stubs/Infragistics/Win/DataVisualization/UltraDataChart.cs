@@ -12,5 +12,18 @@ namespace Infragistics.Win.DataVisualization
         public Brush DefaultAxisMajorStroke { get; set; }
         public bool VerticalZoomable { get; set; }
         public bool HorizontalZoomable { get; set; }
+        public string Title { get; set; }
+        public string Subtitle { get; set; }
+
+        /// <summary>The shown share of the plot's width and height (1 when not zoomed in).</summary>
+        public double WindowScaleHorizontal { get; set; } = 1;
+        public double WindowScaleVertical { get; set; } = 1;
+
+        /// <summary>Shows the whole plot again.</summary>
+        public void ResetZoom()
+        {
+            this.WindowScaleHorizontal = 1;
+            this.WindowScaleVertical = 1;
+        }
     }
 }

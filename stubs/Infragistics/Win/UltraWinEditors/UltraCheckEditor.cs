@@ -6,6 +6,35 @@ namespace Infragistics.Win.UltraWinEditors
 {
     public class UltraCheckEditor : CheckBox, ISupportInitialize
     {
+        public new Infragistics.Win.Appearance Appearance { get; set; } = new Infragistics.Win.Appearance();
+
+        /// <summary>Set through CheckState, so that CheckStateChanged is raised along with CheckedChanged as on .NET (Mono's CheckBox raises only CheckedChanged here).</summary>
+        public new bool Checked
+        {
+            get { return base.Checked; }
+            set { this.CheckState = value ? CheckState.Checked : CheckState.Unchecked; }
+        }
+
+        private UltraCheckEditorUIElement uiElement;
+
+        /// <summary>The element covering the control (its rectangle the client area).</summary>
+        public UltraCheckEditorUIElement UIElement
+        {
+            get
+            {
+                if (this.uiElement == null)
+                    this.uiElement = new UltraCheckEditorUIElement(this);
+                this.uiElement.Rect = this.ClientRectangle;
+                return this.uiElement;
+            }
+        }
+
+        public GlyphInfoBase GlyphInfo { get; set; }
+        public string StyleLibraryName { get; set; }
+        public DefaultableBoolean UseOsThemes { get; set; }
+        public bool UseAppStyling { get; set; } = true;
+        public System.Drawing.Color BackColorInternal { get; set; }
+
         public void BeginInit() { }
         public void EndInit() { }
     }

@@ -1,6 +1,7 @@
-// Stand-in for the vendor control library (not its code): a colour editor whose Value is the chosen colour.
+// Stand-in for the vendor control library (not its code): a colour editor whose Value is the chosen colour (shown as a swatch; a click picks one in the colour dialog).
 using System;
 using System.ComponentModel;
+using System.Drawing;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinEditors
@@ -10,6 +11,7 @@ namespace Infragistics.Win.UltraWinEditors
         private object value;
 
         public event EventHandler ColorChanged;
+        public event EventHandler ValueChanged;
 
         public object Value
         {
@@ -20,6 +22,36 @@ namespace Infragistics.Win.UltraWinEditors
                     return;
                 this.value = value;
                 ColorChanged?.Invoke(this, EventArgs.Empty);
+                ValueChanged?.Invoke(this, EventArgs.Empty);
+                this.Invalidate();
+            }
+        }
+
+        /// <summary>The chosen colour (the Value as a colour).</summary>
+        public Color Color
+        {
+            get { return this.value is Color ? (Color)this.value : Color.Empty; }
+            set { this.Value = value; }
+        }
+
+        /// <summary>Shows the colour as a swatch.</summary>
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            base.OnPaint(e);
+            using (SolidBrush brush = new SolidBrush(this.Color.IsEmpty ? this.BackColor : this.Color))
+                e.Graphics.FillRectangle(brush, this.ClientRectangle);
+            e.Graphics.DrawRectangle(SystemPens.ControlDark, 0, 0, this.Width - 1, this.Height - 1);
+        }
+
+        /// <summary>A click picks a colour in the colour dialog.</summary>
+        protected override void OnClick(EventArgs e)
+        {
+            base.OnClick(e);
+            using (ColorDialog dialog = new ColorDialog())
+            {
+                dialog.Color = this.Color;
+                if (dialog.ShowDialog(this) == DialogResult.OK)
+                    this.Color = dialog.Color;
             }
         }
 

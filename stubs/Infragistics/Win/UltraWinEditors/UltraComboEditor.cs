@@ -27,6 +27,24 @@ namespace Infragistics.Win.UltraWinEditors
 
 		public new DropDownStyle DropDownStyle { get; set; }
 
+		/// <summary>Named appearances the items can refer to.</summary>
+		public AppearancesCollection Appearances { get; } = new AppearancesCollection();
+
+		public new Infragistics.Win.AutoCompleteMode AutoCompleteMode { get; set; }
+
+		public ButtonDisplayStyle DropDownButtonDisplayStyle { get; set; }
+
+		public bool Nullable { get; set; } = true;
+
+		/// <summary>The index of the first item whose display text starts with the text (case-insensitive), or -1.</summary>
+		public new int FindString(string s)
+		{
+			for (int i = 0; i < this.items.Count; i++)
+				if (s != null && (this.items[i].DisplayText ?? string.Empty).StartsWith(s, StringComparison.CurrentCultureIgnoreCase))
+					return i;
+			return -1;
+		}
+
 		public new int SelectedIndex
 		{
 			get { return this.selectedIndex; }

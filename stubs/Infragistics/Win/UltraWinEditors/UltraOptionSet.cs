@@ -71,6 +71,26 @@ namespace Infragistics.Win.UltraWinEditors
         public AppearanceBase Appearance { get; set; }
         public Color BackColorInternal { get; set; }
         public UIElementBorderStyle BorderStyle { get; set; }
+        private UltraOptionSetUIElement uiElement;
+
+        /// <summary>The element covering the control (its rectangle the client area).</summary>
+        public UltraOptionSetUIElement UIElement
+        {
+            get
+            {
+                if (this.uiElement == null)
+                    this.uiElement = new UltraOptionSetUIElement(this);
+                this.uiElement.Rect = this.ClientRectangle;
+                return this.uiElement;
+            }
+        }
+
+        public GlyphInfoBase GlyphInfo { get; set; }
+        public string StyleLibraryName { get; set; }
+        public DefaultableBoolean UseOsThemes { get; set; }
+        public bool UseAppStyling { get; set; } = true;
+        public Point ItemOrigin { get; set; }
+        public int TextIndentation { get; set; }
 
         public DefaultableBoolean UseFlatMode { get; set; }
 

@@ -19,5 +19,27 @@ namespace Infragistics.Win.UltraWinEditors
 		}
 
 		public Color BorderShadowColor { get; set; }
+
+		private Appearance appearance;
+
+		public Appearance Appearance
+		{
+			get { return this.appearance ?? (this.appearance = new Appearance()); }
+			set { this.appearance = value; }
+		}
+
+		public new UIElementBorderStyle BorderStyle { get; set; }
+		private ScaleImage scaleImage;
+
+		/// <summary>Shown through the picture box's size mode: scaled to fit unless Never.</summary>
+		public ScaleImage ScaleImage
+		{
+			get { return this.scaleImage; }
+			set
+			{
+				this.scaleImage = value;
+				this.SizeMode = value == ScaleImage.Never ? PictureBoxSizeMode.Normal : PictureBoxSizeMode.Zoom;
+			}
+		}
 	}
 }

@@ -5,6 +5,9 @@ namespace Infragistics.Win.UltraWinEditors
 {
     public class UltraTrackBar : TrackBar
     {
+        /// <summary>The space around the track (a size, not a WinForms Padding).</summary>
+        public new System.Drawing.Size Padding { get; set; }
+
         public int MinValue
         {
             get { return Minimum; }
@@ -16,5 +19,15 @@ namespace Infragistics.Win.UltraWinEditors
             get { return Maximum; }
             set { Maximum = value; }
         }
+
+        /// <summary>The value as an object.</summary>
+        public object ValueObject
+        {
+            get { return Value; }
+            set { Value = System.Convert.ToInt32(value); }
+        }
+
+        public TrackBarViewStyle ViewStyle { get; set; }
+        public UIElementButtonStyle ButtonStyle { get; set; }
     }
 }

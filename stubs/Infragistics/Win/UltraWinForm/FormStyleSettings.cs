@@ -13,6 +13,7 @@ namespace Infragistics.Win.UltraWinForm
         }
 
         public FormDisplayStyle FormDisplayStyle { get; set; }
+        public UltraFormStyle Style { get; set; }
 
         private string caption;
 

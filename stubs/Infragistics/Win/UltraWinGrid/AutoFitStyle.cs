@@ -3,7 +3,7 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public enum AutoFitStyle
 	{
-		ResizeAllColumns,
 		None,
+		ResizeAllColumns,
 	}
 }

@@ -24,6 +24,19 @@ namespace Infragistics.Win.UltraWinGrid
 			this.bands.Add(band);
 		}
 
+		/// <summary>A top designer band replaces the first band; a child band is added under the band of its parent index.</summary>
+		internal void AddDesignerBand(UltraGridBand band)
+		{
+			band.Layout = this.Layout;
+			if (band.ParentIndex < 0)
+				this.bands[0] = band;
+			else
+			{
+				band.ParentBand = this.bands[band.ParentIndex];
+				this.bands.Add(band);
+			}
+		}
+
 		public BandEnumerator GetEnumerator()
 		{
 			return new BandEnumerator(this.bands.GetEnumerator());

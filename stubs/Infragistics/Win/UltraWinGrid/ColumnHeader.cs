@@ -6,7 +6,7 @@ namespace Infragistics.Win.UltraWinGrid
 		public int VisiblePosition { get; set; }
 
 		/// <summary>The column this header heads.</summary>
-		internal UltraGridColumn Column { get; set; }
+		public UltraGridColumn Column { get; internal set; }
 
 		public override UltraGridBand Band
 		{

@@ -42,6 +42,24 @@ namespace Infragistics.Win.UltraWinGrid
 			this.columns.Clear();
 		}
 
+		/// <summary>Adds designer columns to the band.</summary>
+		public void AddRange(object[] columns)
+		{
+			foreach (UltraGridColumn column in columns)
+			{
+				column.Band = this.Band;
+				this.columns.Add(column);
+			}
+		}
+
+		/// <summary>Before a new binding: drops the columns made for fields; designer columns stay, unbound.</summary>
+		internal void ClearBound()
+		{
+			this.columns.RemoveAll(c => !c.IsDesignerColumn);
+			foreach (UltraGridColumn column in this.columns)
+				column.Property = null;
+		}
+
 		public ColumnEnumerator GetEnumerator()
 		{
 			return new ColumnEnumerator(this.columns.GetEnumerator());

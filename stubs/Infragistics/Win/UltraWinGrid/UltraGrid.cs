@@ -32,6 +32,7 @@ namespace Infragistics.Win.UltraWinGrid
 		public event CellEventHandler CellChange;
 		public event InitializeRowEventHandler InitializeRow;
 		public event AfterSelectChangeEventHandler AfterSelectChange;
+		public event BeforeSelectChangeEventHandler BeforeSelectChange;
 		public event CellEventHandler ClickCellButton;
 		public event CellEventHandler AfterCellUpdate;
 
@@ -74,6 +75,14 @@ namespace Infragistics.Win.UltraWinGrid
 			this.DataSource = dataSource;
 		}
 
+		/// <summary>Raises BeforeSelectChange; true when a handler cancelled the change.</summary>
+		internal bool OnBeforeSelectChange(BeforeSelectChangeEventArgs e)
+		{
+			if (this.BeforeSelectChange != null)
+				this.BeforeSelectChange(this, e);
+			return e.Cancel;
+		}
+
 		internal void OnAfterSelectChange(AfterSelectChangeEventArgs e)
 		{
 			this.Invalidate();
@@ -111,6 +120,8 @@ namespace Infragistics.Win.UltraWinGrid
 					childAccessors[childAccessors.Length - 1] = property;
 					this.AddColumns(childBand, childAccessors);
 				}
+				else if (band.Columns.Exists(property.Name) && band.Columns[property.Name].IsDesignerColumn)
+					band.Columns[property.Name].Property = property;
 				else
 					band.Columns.Add(new UltraGridColumn(band, property.Name, property));
 			}
@@ -213,7 +224,7 @@ namespace Infragistics.Win.UltraWinGrid
 				((IBindingList)this.list).ListChanged -= this.OnListChanged;
 			this.list = this.dataSource == null ? null : ListBindingHelper.GetList(this.dataSource) as IList;
 			UltraGridBand band = this.displayLayout.Bands[0];
-			band.Columns.Clear();
+			band.Columns.ClearBound();
 			this.displayLayout.Bands.RemoveChildBands();
 			this.rows.Reset();
 			this.activeCell = null;
@@ -230,6 +241,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (this.InitializeLayout != null)
 				this.InitializeLayout(this, new InitializeLayoutEventArgs(this.displayLayout));
 			this.InitializeRows(this.rows);
+			this.SyncUIElement();
 			this.Invalidate();
 		}
 
@@ -414,15 +426,23 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
-		/// <summary>The bounds of the band's shown columns (ordered by visible position) on the line at y.</summary>
+		/// <summary>The bounds of the band's shown columns (ordered by visible position) on the line at y: a button column is two lines wide, the others share the rest.</summary>
 		private List<KeyValuePair<UltraGridColumn, Rectangle>> GetCellBounds(UltraGridBand band, int y)
 		{
 			List<UltraGridColumn> columns = band.Columns.Where(c => !c.Hidden).OrderBy(c => c.Header.VisiblePosition).ToList();
 			int indent = band.Depth * BandIndent;
-			int width = columns.Count == 0 ? 0 : Math.Max(0, this.ClientSize.Width - indent) / columns.Count;
+			int buttonWidth = 2 * this.LineHeight;
+			int buttonColumns = columns.Count(c => c.Style == ColumnStyle.Button);
+			int textColumns = columns.Count - buttonColumns;
+			int width = textColumns == 0 ? 0 : Math.Max(0, this.ClientSize.Width - indent - buttonColumns * buttonWidth) / textColumns;
 			List<KeyValuePair<UltraGridColumn, Rectangle>> bounds = new List<KeyValuePair<UltraGridColumn, Rectangle>>();
-			for (int i = 0; i < columns.Count; i++)
-				bounds.Add(new KeyValuePair<UltraGridColumn, Rectangle>(columns[i], new Rectangle(indent + i * width, y, width, this.LineHeight)));
+			int x = indent;
+			foreach (UltraGridColumn column in columns)
+			{
+				int columnWidth = column.Style == ColumnStyle.Button ? buttonWidth : width;
+				bounds.Add(new KeyValuePair<UltraGridColumn, Rectangle>(column, new Rectangle(x, y, columnWidth, this.LineHeight)));
+				x += columnWidth;
+			}
 			return bounds;
 		}
 
@@ -449,8 +469,33 @@ namespace Infragistics.Win.UltraWinGrid
 			return null;
 		}
 
+		/// <summary>The bounds of the column captions shown, top to bottom (the header elements of the grid's element).</summary>
+		internal List<KeyValuePair<HeaderBase, Rectangle>> GetHeaderBounds()
+		{
+			List<KeyValuePair<HeaderBase, Rectangle>> headers = new List<KeyValuePair<HeaderBase, Rectangle>>();
+			List<object> lines = this.GetLines();
+			for (int i = 0; i < lines.Count; i++)
+			{
+				RowsCollection captionRows = lines[i] as RowsCollection;
+				if (captionRows == null)
+					continue;
+				foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(captionRows.Band, i * this.LineHeight - this.scrollOffset))
+					headers.Add(new KeyValuePair<HeaderBase, Rectangle>(bounds.Key.Header, bounds.Value));
+			}
+			return headers;
+		}
+
+		/// <summary>The grid's element covers the client area; its header elements are laid out again on next use.</summary>
+		private void SyncUIElement()
+		{
+			UIElement element = this.displayLayout.UIElement;
+			element.Rect = this.ClientRectangle;
+			element.DirtyChildElements(false);
+		}
+
 		protected override void OnPaint(PaintEventArgs e)
 		{
+			this.SyncUIElement();
 			base.OnPaint(e);
 			List<object> lines = this.GetLines();
 			TextFormatFlags flags = TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix;
@@ -501,7 +546,7 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
-		/// <summary>A left press on a cell makes its row and the cell active, selects the cell where its band selects single cells (raising AfterSelectChange) and raises ClickCellButton for a button column.</summary>
+		/// <summary>A left press on a cell makes its row and the cell active, selects the cell where its band selects single cells (raising BeforeSelectChange, whose cancel keeps the selection, then AfterSelectChange) and raises ClickCellButton for a button column.</summary>
 		protected override void OnMouseDown(MouseEventArgs e)
 		{
 			this.Focus();
@@ -510,7 +555,9 @@ namespace Infragistics.Win.UltraWinGrid
 			{
 				this.ActiveRow = cell.Row;
 				this.ActiveCell = cell;
-				if (this.GetSelectTypeCell(cell.Band) == SelectType.Single && !(this.selected.Cells.Count == 1 && this.selected.Cells[0] == cell))
+				BeforeSelectChangeEventArgs before = new BeforeSelectChangeEventArgs(typeof(UltraGridCell));
+				if (this.GetSelectTypeCell(cell.Band) == SelectType.Single && !(this.selected.Cells.Count == 1 && this.selected.Cells[0] == cell)
+					&& !this.OnBeforeSelectChange(before))
 				{
 					this.selected.Cells.Reset();
 					this.selected.Cells.Add(cell);
@@ -532,6 +579,7 @@ namespace Infragistics.Win.UltraWinGrid
 
 		protected override void OnResize(EventArgs e)
 		{
+			this.SyncUIElement();
 			base.OnResize(e);
 			this.Invalidate();
 		}

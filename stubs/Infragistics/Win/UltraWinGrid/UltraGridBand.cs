@@ -10,6 +10,17 @@ namespace Infragistics.Win.UltraWinGrid
 			this.columns.Band = this;
 		}
 
+		/// <summary>A band the designer defines (parentIndex -1 for the top band).</summary>
+		public UltraGridBand(string key, int parentIndex)
+			: this()
+		{
+			this.Key = key;
+			this.ParentIndex = parentIndex;
+		}
+
+		/// <summary>The index of the parent band a designer band names (-1 for the top band).</summary>
+		internal int ParentIndex { get; private set; } = -1;
+
 		public ColumnsCollection Columns
 		{
 			get { return this.columns; }
@@ -64,6 +75,13 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		public bool CardView { get; set; }
+		public UltraGridCardSettings CardSettings { get; } = new UltraGridCardSettings();
+
+		/// <summary>Puts HeaderVisible back to its default (false).</summary>
+		public void ResetHeaderVisible()
+		{
+			this.HeaderVisible = false;
+		}
 		public bool UseRowLayout { get; set; }
 		public RowLayoutLabelStyle RowLayoutLabelStyle { get; set; }
 		public BandHeader Header { get { return this.header ?? (this.header = new BandHeader(this)); } }

@@ -30,6 +30,7 @@ namespace Infragistics.Win.UltraWinGrid
 				if (this.Column.Property == null)
 				{
 					this.unboundValue = value;
+					this.Row.Grid.OnAfterCellUpdate(new CellEventArgs(this));
 					return;
 				}
 				try
@@ -63,6 +64,12 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 				return value == null ? string.Empty : value.ToString();
 			}
+		}
+
+		/// <summary>Whether this is the grid's active cell.</summary>
+		public bool IsActiveCell
+		{
+			get { return this.Row.Grid.ActiveCell == this; }
 		}
 
 		public bool CanEnterEditMode

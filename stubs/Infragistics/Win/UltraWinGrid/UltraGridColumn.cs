@@ -16,7 +16,23 @@ namespace Infragistics.Win.UltraWinGrid
 			this.header.Column = this;
 		}
 
-		public UltraGridBand Band { get; private set; }
+		/// <summary>A column the designer defines; it stays when the grid binds and shows the field of its key, if any.</summary>
+		public UltraGridColumn(string key)
+			: this(null, key, null)
+		{
+			this.IsDesignerColumn = true;
+		}
+
+		/// <summary>Like UltraGridColumn(key); the number is not used by the stand-in.</summary>
+		public UltraGridColumn(string key, int index)
+			: this(key)
+		{
+		}
+
+		/// <summary>Made by the designer (kept when the grid binds) rather than for a field.</summary>
+		internal bool IsDesignerColumn { get; private set; }
+
+		public UltraGridBand Band { get; internal set; }
 		public string Key { get; private set; }
 
 		public ColumnHeader Header
@@ -30,7 +46,7 @@ namespace Infragistics.Win.UltraWinGrid
 		public AutoCompleteMode AutoCompleteMode { get; set; }
 
 		/// <summary>The field of the list objects this column shows (null for an unbound column).</summary>
-		internal PropertyDescriptor Property { get; private set; }
+		internal PropertyDescriptor Property { get; set; }
 
 		public bool Hidden { get; set; }
 		public bool LockedWidth { get; set; }

@@ -26,6 +26,12 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.bands; }
 		}
 
+		/// <summary>Takes the bands the designer defines.</summary>
+		public BandsSerializer BandsSerializer
+		{
+			get { return new BandsSerializer(this); }
+		}
+
 		public ValueListsCollection ValueLists
 		{
 			get { return this.valueLists; }
@@ -143,6 +149,45 @@ namespace Infragistics.Win.UltraWinGrid
 		internal int GetBorderThickness(UIElementBorderStyle borderStyle)
 		{
 			return DrawUtility.CalculateBorderWidths(borderStyle).Left;
+		}
+
+		/// <summary>Writes the layout's settings to the stream as XML: the auto-fit style and, per band, each column's width, hidden state and position.</summary>
+		public void Save(System.IO.Stream stream)
+		{
+			System.Xml.Linq.XElement root = new System.Xml.Linq.XElement("Layout", new System.Xml.Linq.XAttribute("AutoFitStyle", this.AutoFitStyle));
+			foreach (UltraGridBand band in this.bands)
+			{
+				System.Xml.Linq.XElement bandElement = new System.Xml.Linq.XElement("Band", new System.Xml.Linq.XAttribute("Key", band.Key ?? string.Empty));
+				foreach (UltraGridColumn column in band.Columns)
+					bandElement.Add(new System.Xml.Linq.XElement("Column", new System.Xml.Linq.XAttribute("Key", column.Key),
+						new System.Xml.Linq.XAttribute("Width", column.Width), new System.Xml.Linq.XAttribute("Hidden", column.Hidden),
+						new System.Xml.Linq.XAttribute("VisiblePosition", column.Header.VisiblePosition)));
+				root.Add(bandElement);
+			}
+			new System.Xml.Linq.XDocument(root).Save(stream);
+		}
+
+		/// <summary>Reads what Save wrote and applies it to the bands and columns of the same keys.</summary>
+		public void Load(System.IO.Stream stream)
+		{
+			System.Xml.Linq.XElement root = System.Xml.Linq.XDocument.Load(stream).Root;
+			this.AutoFitStyle = (AutoFitStyle)Enum.Parse(typeof(AutoFitStyle), (string)root.Attribute("AutoFitStyle"));
+			foreach (System.Xml.Linq.XElement bandElement in root.Elements("Band"))
+				foreach (UltraGridBand band in this.bands)
+				{
+					if ((band.Key ?? string.Empty) != (string)bandElement.Attribute("Key"))
+						continue;
+					foreach (System.Xml.Linq.XElement columnElement in bandElement.Elements("Column"))
+						foreach (UltraGridColumn column in band.Columns)
+							if (column.Key == (string)columnElement.Attribute("Key"))
+							{
+								column.Width = (int)columnElement.Attribute("Width");
+								column.Hidden = (bool)columnElement.Attribute("Hidden");
+								column.Header.VisiblePosition = (int)columnElement.Attribute("VisiblePosition");
+							}
+				}
+			if (this.Grid != null)
+				this.Grid.Invalidate();
 		}
 
 		/// <summary>A shallow copy.</summary>

@@ -35,6 +35,29 @@ namespace Infragistics.Win.UltraWinGrid
 		public TipStyle TipStyleCell { get; set; }
 		public RowSizing RowSizing { get; set; }
 		public HeaderPlacement HeaderPlacement { get; set; }
+		public AllowColSizing AllowColSizing { get; set; }
+		public AllowColMoving AllowColMoving { get; set; }
+		public SupportDataErrorInfo SupportDataErrorInfo { get; set; }
+		public Appearance CardCaptionAppearance { get; set; } = new Appearance();
+		public Appearance SelectedCardCaptionAppearance { get; set; } = new Appearance();
+		public int CardSpacing { get; set; }
+		public UIElementBorderStyle BorderStyleCardArea { get; set; }
+		public UIElementBorderStyle BorderStyleHeader { get; set; }
+
+		/// <summary>Puts every setting back to its default: values to their type's default, appearances to new empty ones.</summary>
+		public void Reset()
+		{
+			foreach (System.Reflection.PropertyInfo property in typeof(UltraGridOverride).GetProperties())
+			{
+				if (!property.CanWrite)
+					continue;
+				if (property.PropertyType == typeof(Appearance))
+					property.SetValue(this, new Appearance(), null);
+				else
+					property.SetValue(this, property.PropertyType.IsValueType ? System.Activator.CreateInstance(property.PropertyType) : null, null);
+			}
+		}
+		public Appearance DataErrorCellAppearance { get; set; } = new Appearance();
 
 		public void ResetBorderStyleCell()
 		{

@@ -70,6 +70,25 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.cells; }
 		}
 
+		private DataErrorInfo dataErrorInfo;
+
+		/// <summary>The row's data errors (those of its DataRow when it shows one).</summary>
+		public DataErrorInfo DataErrorInfo
+		{
+			get { return this.dataErrorInfo ?? (this.dataErrorInfo = new DataErrorInfo(this)); }
+		}
+
+		public DataErrorInfo DataErrorInfoResolved
+		{
+			get { return this.DataErrorInfo; }
+		}
+
+		/// <summary>Whether this is the grid's active row.</summary>
+		public bool Activated
+		{
+			get { return this.Grid.ActiveRow == this; }
+		}
+
 		public string GetCellText(UltraGridColumn column)
 		{
 			return this.cells[column].Text;

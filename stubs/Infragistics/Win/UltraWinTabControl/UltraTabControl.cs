@@ -20,6 +20,9 @@ namespace Infragistics.Win.UltraWinTabControl
 		public override UltraTabsCollection Tabs { get; }
 		public UltraTabSharedControlsPage SharedControlsPage { get; set; }
 		public UltraTabControlStyle Style { get; set; }
+		public Appearance Appearance { get; set; } = new Appearance();
+		public DefaultableInteger SpaceBeforeTabs { get; set; }
+		public Infragistics.Win.UltraWinTabs.TextOrientation TextOrientation { get; set; }
 
 		public override UltraTabControlStyle StyleResolved
 		{

@@ -9,5 +9,8 @@ namespace Infragistics.Win.UltraWinTabControl
 		NotePageFlat,
 		VisualStudio2005,
 		Wizard,
+		FlatThickBorder3D,
+		StateButtons,
+		ExplorerBarShowGroupHeaders,
 	}
 }

@@ -9,7 +9,15 @@ namespace Infragistics.Win.UltraWinToolbars
         Caption,
         StandardMdiChildrenNonMaximized,
         Aero,
+        MenuButtonControlBox,
         RoundedFixedSizeThinBorder,
+        DisplayApplicationCaptionAndSystemControls,
         MDIParentAlwaysContained,
+        RoundedBorder,
+        Standard,
+        TitleBarWithToolbar,
+        RoundedFixedSizeThinBorderCaption,
+        None,
+        Office2007,
     }
 }

@@ -10,6 +10,9 @@ namespace Infragistics.Win.UltraWinToolbars
 		public bool Enabled { get; set; } = true;
 		public object Tag { get; set; }
 		public string ToolTipText { get; set; }
+		public ToolDisplayStyle DisplayStyle { get; set; }
+		public int MergeOrder { get; set; }
+		public System.Windows.Forms.Shortcut Shortcut { get; set; }
 
 		public AppearancesSmall AppearancesSmall
 		{

@@ -29,5 +29,6 @@ namespace Infragistics.Win.UltraWinToolbars
 		}
 
 		public string ForceApplyResources { get; set; }
+		public object Tag { get; set; }
 	}
 }

@@ -14,7 +14,7 @@ namespace Infragistics.Win.UltraWinTree
 
 		public bool Visible
 		{
-			get { return this.column.Visible != DefaultableBoolean.False && !this.column.Hidden; }
+			get { return this.column.Visible && !this.column.Hidden; }
 		}
 
 		/// <summary>The column's position, else the column set's (Default means beside nothing: Left).</summary>

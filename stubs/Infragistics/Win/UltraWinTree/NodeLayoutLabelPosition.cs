@@ -10,5 +10,6 @@ namespace Infragistics.Win.UltraWinTree
 		Top,
 		Bottom,
 		LabelOnly,
+		CellLeft,
 	}
 }

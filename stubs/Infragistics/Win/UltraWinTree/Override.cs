@@ -21,6 +21,16 @@ namespace Infragistics.Win.UltraWinTree
 		public NodeStyle NodeStyle { get; set; }
 		public NodeDoubleClickAction NodeDoubleClickAction { get; set; }
 		public TipStyleNode TipStyleNode { get; set; }
+		public DefaultableBoolean Multiline { get; set; }
+		public int MaxLabelWidth { get; set; }
+
+		private Appearance activeNodeAppearance;
+
+		public Appearance ActiveNodeAppearance
+		{
+			get { return this.activeNodeAppearance ?? (this.activeNodeAppearance = new Appearance()); }
+			set { this.activeNodeAppearance = value; }
+		}
 
 		public Appearance NodeAppearance
 		{

@@ -7,5 +7,6 @@ namespace Infragistics.Win.UltraWinTree
 		None,
 		Single,
 		Extended,
+		ExtendedAutoDrag,
 	}
 }

@@ -42,6 +42,38 @@ namespace Infragistics.Win.UltraWinTree
 			return this.Add(new UltraTreeNode());
 		}
 
+		public UltraTreeNode Add(string key)
+		{
+			return this.Add(new UltraTreeNode(key, key));
+		}
+
+		public bool Exists(string key)
+		{
+			return this.nodes.Exists(n => n.Key == key);
+		}
+
+		/// <summary>Orders these nodes and, level by level, their descendants by their cells of the column (a stable sort).</summary>
+		internal void SortByColumn(UltraTreeNodeColumn column, bool descending)
+		{
+			System.Collections.IComparer comparer = column.SortComparer ?? new CellValueComparer();
+			List<UltraTreeNode> sorted = System.Linq.Enumerable.ToList(System.Linq.Enumerable.OrderBy(this.nodes, n => n.Cells[column], System.Collections.Generic.Comparer<UltraTreeNodeCell>.Create((x, y) => descending ? comparer.Compare(y, x) : comparer.Compare(x, y))));
+			this.nodes.Clear();
+			this.nodes.AddRange(sorted);
+			foreach (UltraTreeNode node in sorted)
+				if (node.HasNodes)
+					node.Nodes.SortByColumn(column, descending);
+			if (this.Tree != null)
+				this.Tree.Invalidate();
+		}
+
+		private sealed class CellValueComparer : System.Collections.IComparer
+		{
+			public int Compare(object x, object y)
+			{
+				return System.Collections.Comparer.Default.Compare(((UltraTreeNodeCell)x).Value, ((UltraTreeNodeCell)y).Value);
+			}
+		}
+
 		public UltraTreeNode Add(string key, string text)
 		{
 			return this.Add(new UltraTreeNode(key, text));
@@ -51,6 +83,12 @@ namespace Infragistics.Win.UltraWinTree
 		{
 			this.Insert(this.nodes.Count, node);
 			return node;
+		}
+
+		public void AddRange(UltraTreeNode[] nodes)
+		{
+			foreach (UltraTreeNode node in nodes)
+				this.Add(node);
 		}
 
 		public void Insert(int index, UltraTreeNode node)

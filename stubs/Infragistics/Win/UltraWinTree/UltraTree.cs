@@ -23,6 +23,8 @@ namespace Infragistics.Win.UltraWinTree
 
 		public event EventHandler<AfterCheckSynchronizationCompleteEventArgs> AfterCheckSynchronizationComplete;
 		public event EventHandler SelectionDragStart;
+		public event AfterNodeSelectEventHandler AfterSelect;
+		public event EventHandler<NodeEventArgs> AfterActivate;
 
 		public UltraTree()
 		{
@@ -42,7 +44,14 @@ namespace Infragistics.Win.UltraWinTree
 		public UltraTreeNode ActiveNode
 		{
 			get { return this.activeNode; }
-			set { this.activeNode = value; this.Invalidate(); }
+			set
+			{
+				if (this.activeNode == value) return;
+				this.activeNode = value;
+				this.Invalidate();
+				if (this.AfterActivate != null)
+					this.AfterActivate(this, new NodeEventArgs(value));
+			}
 		}
 
 		public Override Override
@@ -78,6 +87,9 @@ namespace Infragistics.Win.UltraWinTree
 		public bool FullRowSelect { get; set; }
 		public bool ShowRootLines { get; set; } = true;
 		public bool ShowLines { get; set; } = true;
+		public Color ImageTransparentColor { get; set; }
+		public Color NodeConnectorColor { get; set; }
+		public Scrollbar Scrollable { get; set; }
 		public Image ExpansionIndicatorImageCollapsed { get; set; }
 		public Image ExpansionIndicatorImageCollapsedHotTracked { get; set; }
 		public Image ExpansionIndicatorImageExpanded { get; set; }
@@ -85,6 +97,15 @@ namespace Infragistics.Win.UltraWinTree
 		public Size ExpansionIndicatorSize { get; set; }
 		public IUIElementDrawFilter DrawFilter { get; set; }
 		public IUIElementCreationFilter CreationFilter { get; set; }
+		public ViewStyle ViewStyle { get; set; }
+		public int Indent { get; set; }
+
+		private UltraTreeColumnSettings columnSettings;
+
+		public UltraTreeColumnSettings ColumnSettings
+		{
+			get { return this.columnSettings ?? (this.columnSettings = new UltraTreeColumnSettings(this)); }
+		}
 
 		public void BeginInit()
 		{
@@ -269,6 +290,14 @@ namespace Infragistics.Win.UltraWinTree
 			EventHandler<AfterCheckSynchronizationCompleteEventArgs> handler = this.AfterCheckSynchronizationComplete;
 			if (handler != null)
 				handler(this, new AfterCheckSynchronizationCompleteEventArgs(affectedNodes));
+		}
+
+		/// <summary>Raised when a node's Selected value changes.</summary>
+		protected internal virtual void OnAfterSelect(SelectEventArgs e)
+		{
+			AfterNodeSelectEventHandler handler = this.AfterSelect;
+			if (handler != null)
+				handler(this, e);
 		}
 
 		protected virtual void OnSelectionDragStart(EventArgs e)

@@ -23,9 +23,43 @@ namespace Infragistics.Win.UltraWinTree
 
 		public string Key { get; set; }
 		public string Text { get; set; }
+		public string ForceApplyResources { get; set; }
 		public object Tag { get; set; }
 		public bool Expanded { get; set; }
 		public Rectangle Bounds { get; internal set; }
+
+		private Dictionary<UltraTreeNodeColumn, object> cellValues;
+		private UltraTreeNodeCellsCollection cells;
+
+		public void SetCellValue(UltraTreeNodeColumn column, object value)
+		{
+			(this.cellValues ?? (this.cellValues = new Dictionary<UltraTreeNodeColumn, object>()))[column] = value;
+		}
+
+		/// <summary>The value set for the column's cell, else null.</summary>
+		public object GetCellValue(UltraTreeNodeColumn column)
+		{
+			object value;
+			return this.cellValues != null && this.cellValues.TryGetValue(column, out value) ? value : null;
+		}
+
+		public UltraTreeNodeCellsCollection Cells
+		{
+			get { return this.cells ?? (this.cells = new UltraTreeNodeCellsCollection(this)); }
+		}
+
+		/// <summary>The column set the node shows: the tree's root column set.</summary>
+		public UltraTreeColumnSet DisplayColumnSetResolved
+		{
+			get { return this.Control != null ? this.Control.ColumnSettings.RootColumnSet : null; }
+		}
+
+		private ImagesCollection leftImages;
+
+		public ImagesCollection LeftImages
+		{
+			get { return this.leftImages ?? (this.leftImages = new ImagesCollection()); }
+		}
 
 		internal TreeNodesCollection ParentCollection { get; set; }
 
@@ -85,6 +119,7 @@ namespace Infragistics.Win.UltraWinTree
 				UltraTree tree = this.Control;
 				if (tree == null)
 					return;
+				bool wasSelected = this.Selected;
 				if (value)
 				{
 					tree.SelectedNodes.Clear();
@@ -95,6 +130,8 @@ namespace Infragistics.Win.UltraWinTree
 					tree.SelectedNodes.Remove(this);
 				}
 				tree.Invalidate();
+				if (wasSelected != value)
+					tree.OnAfterSelect(new SelectEventArgs((SelectedNodesCollection)tree.SelectedNodes.Clone()));
 			}
 		}
 

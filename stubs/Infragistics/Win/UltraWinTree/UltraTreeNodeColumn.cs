@@ -22,7 +22,23 @@ namespace Infragistics.Win.UltraWinTree
 
 		public string Key { get; set; }
 		public string Text { get; set; }
-		public DefaultableBoolean Visible { get; set; }
+		public bool Visible { get; set; } = true;
+		public Type DataType { get; set; }
+		public System.Collections.IComparer SortComparer { get; set; }
+
+		private SortType sortType;
+
+		/// <summary>Setting Ascending or Descending sorts the nodes of the column's tree (each level among its siblings) by their cells of this column, with SortComparer when set.</summary>
+		public SortType SortType
+		{
+			get { return this.sortType; }
+			set
+			{
+				this.sortType = value;
+				if ((value == SortType.Ascending || value == SortType.Descending) && this.Control != null)
+					this.Control.Nodes.SortByColumn(this, value == SortType.Descending);
+			}
+		}
 		public bool Hidden { get; set; }
 		public DefaultableBoolean AllowSorting { get; set; }
 		public DefaultableBoolean HeaderWrapText { get; set; }

@@ -42,6 +42,11 @@ namespace Infragistics.Win.UltraWinTree
 			this.columns.Add(column);
 		}
 
+		public void Clear()
+		{
+			this.columns.Clear();
+		}
+
 		public IEnumerator<UltraTreeNodeColumn> GetEnumerator()
 		{
 			return this.columns.GetEnumerator();

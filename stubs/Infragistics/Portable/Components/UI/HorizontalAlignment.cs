@@ -4,6 +4,7 @@ namespace Infragistics.Portable.Components.UI
     public enum HorizontalAlignment
     {
         Center,
-        Right
+        Right,
+        Far
     }
 }

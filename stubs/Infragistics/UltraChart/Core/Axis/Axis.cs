@@ -1,5 +1,6 @@
 // Stand-in for the vendor control library (not its code): base of the chart's axes: data range, visible window and the plot range (MapMinimum..MapMaximum) values are mapped onto.
 using Infragistics.UltraChart.Resources;
+using Infragistics.UltraChart.Resources.Appearance;
 using Infragistics.UltraChart.Shared.Styles;
 
 namespace Infragistics.UltraChart.Core.Axis
@@ -40,6 +41,17 @@ namespace Infragistics.UltraChart.Core.Axis
 		public double MapRange
 		{
 			get { return this.MapMaximum - this.MapMinimum; }
+		}
+
+		public double RangeMin { get; set; }
+		public double RangeMax { get; set; }
+
+		private readonly AxisAppearance appearance = new AxisAppearance();
+
+		/// <summary>The appearance the axis was set up from.</summary>
+		public object GetAppearance()
+		{
+			return this.appearance;
 		}
 
 		public NumericAxisType RulerType { get; set; }

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): the chart's data settings.
+// Stand-in for the vendor control library (not its code): the chart's data settings (its data source and how empty points show).
 using Infragistics.UltraChart.Resources;
 
 namespace Infragistics.UltraChart.Resources.Appearance
@@ -14,5 +14,23 @@ namespace Infragistics.UltraChart.Resources.Appearance
 		}
 
 		public bool ZeroAligned { get; set; }
+		public bool SwapRowsAndColumns { get; set; }
+
+		/// <summary>The table, view or list the chart shows; read again by DataBind.</summary>
+		public object DataSource { get; set; }
+
+		private EmptyAppearance emptyStyle = new EmptyAppearance();
+
+		public EmptyAppearance EmptyStyle
+		{
+			get { return this.emptyStyle; }
+			set { this.emptyStyle = value; }
+		}
+
+		/// <summary>Redraws the chart with the current data source.</summary>
+		public void DataBind()
+		{
+			this.UpdateAll(true, true);
+		}
 	}
 }

@@ -9,5 +9,11 @@ namespace Infragistics.UltraChart.Resources.Appearance
 		public PaintElementType ElementType { get; set; }
 		public Color Fill { get; set; }
 		public Color Stroke { get; set; }
+		public Color FillStopColor { get; set; }
+		public byte FillOpacity { get; set; } = 255;
+		public byte FillStopOpacity { get; set; } = 255;
+		public GradientStyle FillGradientStyle { get; set; }
+		public FillHatchStyle Hatch { get; set; }
+		public int StrokeWidth { get; set; } = 1;
 	}
 }

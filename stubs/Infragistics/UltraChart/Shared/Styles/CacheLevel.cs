@@ -3,6 +3,7 @@ namespace Infragistics.UltraChart.Shared.Styles
 {
 	public enum CacheLevel
 	{
-		LayerLevelCache
+		LayerLevelCache,
+		ViewOnly
 	}
 }

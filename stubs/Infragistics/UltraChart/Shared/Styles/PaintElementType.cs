@@ -5,6 +5,7 @@ namespace Infragistics.UltraChart.Shared.Styles
 	{
 		None,
 		Gradient,
-		CylinderBrightnessGradient
+		CylinderBrightnessGradient,
+		Hatch
 	}
 }

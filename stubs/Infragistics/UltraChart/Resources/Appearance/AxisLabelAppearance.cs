@@ -1,0 +1,33 @@
+// Stand-in for the vendor control library (not its code): the item labels of a chart axis.
+using System.Drawing;
+using Infragistics.UltraChart.Shared.Styles;
+
+namespace Infragistics.UltraChart.Resources.Appearance
+{
+	public class AxisLabelAppearance
+	{
+		private AxisSeriesLabelAppearance seriesLabels = new AxisSeriesLabelAppearance();
+		private AxisLabelLayoutAppearance layout = new AxisLabelLayoutAppearance();
+
+		public AxisSeriesLabelAppearance SeriesLabels
+		{
+			get { return this.seriesLabels; }
+			set { this.seriesLabels = value; }
+		}
+
+		public AxisLabelLayoutAppearance Layout
+		{
+			get { return this.layout; }
+			set { this.layout = value; }
+		}
+
+		public bool Flip { get; set; }
+		public Font Font { get; set; }
+		public string ItemFormatString { get; set; }
+		public StringAlignment HorizontalAlign { get; set; }
+		public StringAlignment VerticalAlign { get; set; }
+		public TextOrientation Orientation { get; set; }
+		public int OrientationAngle { get; set; }
+		public bool Visible { get; set; } = true;
+	}
+}

@@ -1,0 +1,27 @@
+// Stand-in for the vendor control library (not its code): an ellipse annotation of a chart.
+using Infragistics.UltraChart.Shared.Styles;
+
+namespace Infragistics.UltraChart.Resources.Appearance
+{
+	public class EllipseAnnotation : Annotation
+	{
+		private PaintElement pE = new PaintElement();
+		private LabelStyle textStyle = new LabelStyle();
+
+		public PaintElement PE
+		{
+			get { return this.pE; }
+			set { this.pE = value; }
+		}
+
+		public LabelStyle TextStyle
+		{
+			get { return this.textStyle; }
+			set { this.textStyle = value; }
+		}
+
+		public int Width { get; set; }
+		public int Height { get; set; }
+		public LineDrawStyle OutlineDrawStyle { get; set; }
+	}
+}

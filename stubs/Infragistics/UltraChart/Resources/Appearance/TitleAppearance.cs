@@ -1,0 +1,9 @@
+// Stand-in for the vendor control library (not its code): a title of a chart.
+namespace Infragistics.UltraChart.Resources.Appearance
+{
+	public class TitleAppearance
+	{
+		public string Text { get; set; }
+		public bool Visible { get; set; } = true;
+	}
+}

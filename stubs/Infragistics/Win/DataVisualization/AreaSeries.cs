@@ -1,0 +1,11 @@
+// Stand-in for the vendor control library (not its code): a series drawn as a filled area under its values.
+namespace Infragistics.Win.DataVisualization
+{
+    public class AreaSeries : Series
+    {
+        public string ValueMemberPath { get; set; }
+        public CategoryXAxis XAxis { get; set; }
+        public NumericYAxis YAxis { get; set; }
+        public MarkerType MarkerType { get; set; }
+    }
+}

@@ -1,0 +1,12 @@
+// Stand-in for the vendor control library (not its code): a coloured band of a linear gauge's scale.
+namespace Infragistics.Win.DataVisualization
+{
+    public class LinearGraphRange
+    {
+        public string Name { get; set; }
+        public double StartValue { get; set; }
+        public double EndValue { get; set; }
+        public Brush Brush { get; set; }
+        public Brush Outline { get; set; }
+    }
+}

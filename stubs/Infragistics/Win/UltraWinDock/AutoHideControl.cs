@@ -1,0 +1,10 @@
+// Stand-in for the vendor control library (not its code): the control that slides out an unpinned pane.
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinDock
+{
+	public class AutoHideControl : Control
+	{
+		public UltraDockManager Owner { get; set; }
+	}
+}

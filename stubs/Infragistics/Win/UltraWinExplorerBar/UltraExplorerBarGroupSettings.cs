@@ -1,0 +1,15 @@
+// Stand-in for the vendor control library (not its code): the settings of an explorer bar group.
+namespace Infragistics.Win.UltraWinExplorerBar
+{
+	public class UltraExplorerBarGroupSettings
+	{
+		private readonly GroupAppearances appearancesLarge = new GroupAppearances();
+
+		public GroupAppearances AppearancesLarge
+		{
+			get { return this.appearancesLarge; }
+		}
+
+		public GroupStyle Style { get; set; }
+	}
+}

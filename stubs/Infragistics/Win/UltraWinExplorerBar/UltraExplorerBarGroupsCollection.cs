@@ -1,0 +1,76 @@
+// Stand-in for the vendor control library (not its code): the groups of an explorer bar, by index or key.
+using System.Collections;
+using System.Collections.Generic;
+
+namespace Infragistics.Win.UltraWinExplorerBar
+{
+	public class UltraExplorerBarGroupsCollection : IEnumerable<UltraExplorerBarGroup>
+	{
+		private readonly List<UltraExplorerBarGroup> groups = new List<UltraExplorerBarGroup>();
+		private readonly UltraExplorerBar owner;
+
+		internal UltraExplorerBarGroupsCollection(UltraExplorerBar owner)
+		{
+			this.owner = owner;
+		}
+
+		public int Count
+		{
+			get { return this.groups.Count; }
+		}
+
+		public UltraExplorerBarGroup this[int index]
+		{
+			get { return this.groups[index]; }
+		}
+
+		public UltraExplorerBarGroup this[string key]
+		{
+			get
+			{
+				UltraExplorerBarGroup group = this.groups.Find(g => g.Key == key);
+				if (group == null)
+					throw new KeyNotFoundException("No group with the key '" + key + "'.");
+				return group;
+			}
+		}
+
+		public bool Exists(string key)
+		{
+			return this.groups.Exists(g => g.Key == key);
+		}
+
+		public int IndexOf(UltraExplorerBarGroup group)
+		{
+			return this.groups.IndexOf(group);
+		}
+
+		public void Add(UltraExplorerBarGroup group)
+		{
+			this.groups.Add(group);
+			this.owner.OnGroupsChanged();
+		}
+
+		public void AddRange(UltraExplorerBarGroup[] groups)
+		{
+			this.groups.AddRange(groups);
+			this.owner.OnGroupsChanged();
+		}
+
+		public void Clear()
+		{
+			this.groups.Clear();
+			this.owner.OnGroupsChanged();
+		}
+
+		public IEnumerator<UltraExplorerBarGroup> GetEnumerator()
+		{
+			return this.groups.GetEnumerator();
+		}
+
+		IEnumerator IEnumerable.GetEnumerator()
+		{
+			return this.GetEnumerator();
+		}
+	}
+}

@@ -1,0 +1,12 @@
+// Stand-in for the vendor control library (not its code): the arrangement of an explorer bar.
+namespace Infragistics.Win.UltraWinExplorerBar
+{
+	public enum UltraExplorerBarStyle
+	{
+		ExplorerBar,
+		Listbar,
+		OutlookNavigationPane,
+		Toolbox,
+		VisualStudio2005Toolbox
+	}
+}

@@ -1,0 +1,14 @@
+// Stand-in for the vendor control library (not its code): the visual style of a managed form.
+namespace Infragistics.Win.UltraWinForm
+{
+    public enum UltraFormStyle
+    {
+        Default,
+        Office2007,
+        StyleManagerSetting,
+        PresentationX,
+        Office2010Black,
+        Ribbon,
+        WindowsVista,
+    }
+}

@@ -1,0 +1,9 @@
+// Stand-in for the vendor control library (not its code): how tabs are sized and laid out in their row.
+namespace Infragistics.Win.UltraWinTabs
+{
+	public enum TabLayoutStyle
+	{
+		Default,
+		SingleRowJustified
+	}
+}

@@ -1,0 +1,15 @@
+// Stand-in for the vendor control library (not its code): an item of a list tool.
+namespace Infragistics.Win.UltraWinToolbars
+{
+	public class ListToolItem
+	{
+		public ListToolItem(string key, string text)
+		{
+			this.Key = key;
+			this.Text = text;
+		}
+
+		public string Key { get; private set; }
+		public string Text { get; set; }
+	}
+}

@@ -1,0 +1,30 @@
+// Stand-in for the vendor control library (not its code): the tree-wide settings of node columns: the root column set and cell defaults.
+namespace Infragistics.Win.UltraWinTree
+{
+	public class UltraTreeColumnSettings
+	{
+		private readonly UltraTreeColumnSet rootColumnSet = new UltraTreeColumnSet();
+		private Appearance cellAppearance;
+
+		internal UltraTreeColumnSettings(UltraTree tree)
+		{
+			this.rootColumnSet.Control = tree;
+		}
+
+		/// <summary>The columns of the nodes that no other column set is given.</summary>
+		public UltraTreeColumnSet RootColumnSet
+		{
+			get { return this.rootColumnSet; }
+		}
+
+		public UIElementBorderStyle BorderStyleCell { get; set; }
+		public NodeLayoutLabelPosition LabelPosition { get; set; }
+		public AutoFitColumns AutoFitColumns { get; set; }
+
+		public Appearance CellAppearance
+		{
+			get { return this.cellAppearance ?? (this.cellAppearance = new Appearance()); }
+			set { this.cellAppearance = value; }
+		}
+	}
+}

@@ -1,0 +1,29 @@
+// Stand-in for the vendor control library (not its code): the cell of a node for one column: its value and appearance.
+namespace Infragistics.Win.UltraWinTree
+{
+	public class UltraTreeNodeCell
+	{
+		private Appearance appearance;
+
+		internal UltraTreeNodeCell(UltraTreeNode node, UltraTreeNodeColumn column)
+		{
+			this.Node = node;
+			this.Column = column;
+		}
+
+		public UltraTreeNode Node { get; private set; }
+		public UltraTreeNodeColumn Column { get; private set; }
+
+		public object Value
+		{
+			get { return this.Node.GetCellValue(this.Column); }
+			set { this.Node.SetCellValue(this.Column, value); }
+		}
+
+		public Appearance Appearance
+		{
+			get { return this.appearance ?? (this.appearance = new Appearance()); }
+			set { this.appearance = value; }
+		}
+	}
+}
