@@ -35,7 +35,7 @@ Partial Public Class SampleForm
 		'Set main title of this sample.
 		UltraFormManager1.FormStyleSettings.Caption = My.Resources.Resources.SampleTitle
 
-		LoadImagesFor(Me, SplitterTop, SplitterRight, Nothing)
+		System.Windows.Forms.FormManager.LoadImagesFor(Me, SplitterTop, SplitterRight, Nothing)
 
 		'Sets all the required metadata.
 		'Description of the sample.

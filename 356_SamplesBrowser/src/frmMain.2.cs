@@ -668,7 +668,7 @@ namespace SamplesBrowser
             ov.SelectTypeCol = Infragistics.Win.UltraWinGrid.SelectType.None;
             // Select types are None by default, so a click selects cells only in bands that
             // re-enable cell selection.
-            ov.CellClickAction = CellClickAction.RowSelect;
+            ov.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.RowSelect;
 
             // Hide the cell tool tips
             ov.TipStyleCell = Infragistics.Win.UltraWinGrid.TipStyle.Hide;

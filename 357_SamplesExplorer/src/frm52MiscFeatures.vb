@@ -135,18 +135,17 @@ Namespace SamplesExplorer
         ''' Also starts as False. Nothing in this declaration sets it, so any use of it depends on
         ''' code elsewhere in the class assigning True.
         ''' </summary>
-        Private formHasLoaded As Boolean
+        Private formHasLoaded As Boolean = False
         ''' <summary>
-        ''' No Appearance object is created here, so this field is Nothing until assigned. Members
-        ''' must not be read from it before then.
+        ''' One Appearance per form, created by the field initializer before InitializeComponent runs.
         ''' </summary>
-        Private specialRowSeparatorAppearance As Infragistics.Win.Appearance
+        Private specialRowSeparatorAppearance As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         ''' <summary>
         ''' A Boolean field starts as False, so this flag reads False until some code sets it. Any
         ''' code that sets it must also set it back, or it stays True for the rest of the form's
         ''' life.
         ''' </summary>
-        Private inSetSpecialRowSeparatorValue As Boolean
+        Private inSetSpecialRowSeparatorValue As Boolean = False
         ''' <summary>
         ''' Starts as Nothing. A picker form is not created by this declaration, so any use of it
         ''' must handle the unassigned case.

@@ -60,7 +60,7 @@ Public Class SampleFormTests
         Combo.SelectedIndex = Combo.FindString("WaterfallSeries")
 
         Dim waterfall = DirectCast(horizontal.Series.Single(), WaterfallSeries)
-        Assert.Equal(Gold, waterfall.ValueMemberPath)
+        Assert.Equal("Gold", waterfall.ValueMemberPath)
         Assert.Equal(6, DirectCast(waterfall.DataSource, OlympicMedals).Count)
         Assert.Equal("Changes in Gold Medals (USA)", horizontal.Title)
     End Sub

@@ -256,6 +256,7 @@ namespace AllDayEvents
             // 
             resources.ApplyResources(this.ultraDayView1, "ultraDayView1");
             this.ultraDayView1.Name = "ultraDayView1";
+            this.ultraDayView1.CalendarInfo = this.ultraCalendarInfo1;
             // 
             // SplitterRight
             // 

@@ -193,9 +193,9 @@ namespace ChartSamplesExplorerCS.Gallery
         {
             // Runs on Load rather than in the constructor. Image.FromFile throws if a file is
             // missing and keeps each file locked while the image is alive.
-            this.ultraPictureBox5.Image = Image.FromFile(Config.ImagePath + @"\Gallery\TreeMap.png");
-            this.ultraPictureBox4.Image = Image.FromFile(Config.ImagePath + @"\Gallery\TreeMapStyles.png");
-            this.ultraPictureBox3.Image = Image.FromFile(Config.ImagePath + @"\Gallery\TreeMapDrillDown.png");
+            this.ultraPictureBox5.Image = Image.FromFile(Config.ImagePath + @"/Gallery/TreeMap.png");
+            this.ultraPictureBox4.Image = Image.FromFile(Config.ImagePath + @"/Gallery/TreeMapStyles.png");
+            this.ultraPictureBox3.Image = Image.FromFile(Config.ImagePath + @"/Gallery/TreeMapDrillDown.png");
         }
 
         private void picturepanel_MouseEnter(object sender, EventArgs e)

@@ -245,10 +245,10 @@ namespace ChartSamplesExplorerCS.Gallery
 		/// </summary>
 		private void TwoDBarColumnGallery_Load(object sender, System.EventArgs e)
 		{
-			this.ultraPictureBox4.Image = Image.FromFile(Config.ImagePath + @"\Gallery\StackedColumn.png");
-			this.ultraPictureBox3.Image = Image.FromFile(Config.ImagePath + @"\Gallery\StackedBar.png");
-			this.ultraPictureBox2.Image = Image.FromFile(Config.ImagePath + @"\Gallery\Column.png");
-			this.ultraPictureBox1.Image = Image.FromFile(Config.ImagePath + @"\Gallery\Bar.png");
+			this.ultraPictureBox4.Image = Image.FromFile(Config.ImagePath + @"/Gallery/StackedColumn.png");
+			this.ultraPictureBox3.Image = Image.FromFile(Config.ImagePath + @"/Gallery/StackedBar.png");
+			this.ultraPictureBox2.Image = Image.FromFile(Config.ImagePath + @"/Gallery/Column.png");
+			this.ultraPictureBox1.Image = Image.FromFile(Config.ImagePath + @"/Gallery/Bar.png");
 
 		}
 

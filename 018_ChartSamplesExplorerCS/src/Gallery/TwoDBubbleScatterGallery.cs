@@ -153,8 +153,8 @@ namespace ChartSamplesExplorerCS.Gallery
 		{
 			// A missing file throws out of this handler, and each file stays open while its image
 			// is in use.
-			this.ultraPictureBox2.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"\Gallery\Bubble.png");
-			this.ultraPictureBox1.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"\Gallery\Scatter.png");
+			this.ultraPictureBox2.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"/Gallery/Bubble.png");
+			this.ultraPictureBox1.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"/Gallery/Scatter.png");
 
 		}
 

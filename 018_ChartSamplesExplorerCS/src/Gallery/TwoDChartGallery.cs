@@ -637,17 +637,17 @@ namespace ChartSamplesExplorerCS.Gallery
 			// FileNotFoundException is caught; any other load error propagates out of Load.
 			try
 			{
-				this.ultraPictureBox1.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"\Gallery\Column.png");
-				this.ultraPictureBox2.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"\Gallery\Funnel.png");
-				this.ultraPictureBox3.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"\Gallery\Pie.png");
-				this.ultraPictureBox4.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"\Gallery\Heatmap.png");
-				this.ultraPictureBox5.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"\Gallery\Gantt.png");
-				this.ultraPictureBox6.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"\Gallery\Polar.png");
-				this.ultraPictureBox7.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"\Gallery\BoxWhisker.png");
-				this.ultraPictureBox8.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"\Gallery\Candle.png");
-				this.ultraPictureBox9.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"\Gallery\StackedSpline.png");
-				this.ultraPictureBox10.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"\Gallery\Bubble.png");
-				this.ultraPictureBox11.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"\Gallery\StackedSplineArea.png");
+				this.ultraPictureBox1.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"/Gallery/Column.png");
+				this.ultraPictureBox2.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"/Gallery/Funnel.png");
+				this.ultraPictureBox3.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"/Gallery/Pie.png");
+				this.ultraPictureBox4.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"/Gallery/Heatmap.png");
+				this.ultraPictureBox5.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"/Gallery/Gantt.png");
+				this.ultraPictureBox6.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"/Gallery/Polar.png");
+				this.ultraPictureBox7.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"/Gallery/BoxWhisker.png");
+				this.ultraPictureBox8.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"/Gallery/Candle.png");
+				this.ultraPictureBox9.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"/Gallery/StackedSpline.png");
+				this.ultraPictureBox10.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"/Gallery/Bubble.png");
+				this.ultraPictureBox11.Image = System.Drawing.Image.FromFile(Config.ImagePath + @"/Gallery/StackedSplineArea.png");
 			}
 			catch (FileNotFoundException) {}
 		}

@@ -13,7 +13,7 @@ namespace ChartSamplesExplorerCS.Gallery
 
 		private void TwoDFinancialGallery_Load(object sender, EventArgs e)
 		{
-            this.ultraPictureBox1.Image = Image.FromFile(Config.ImagePath + @"\Gallery\Candle.png");
+            this.ultraPictureBox1.Image = Image.FromFile(Config.ImagePath + @"/Gallery/Candle.png");
 		}
 
 		#region Picturepanel events

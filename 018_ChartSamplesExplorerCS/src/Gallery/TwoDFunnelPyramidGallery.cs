@@ -178,8 +178,8 @@ namespace ChartSamplesExplorerCS.Gallery
         /// </summary>
         private void TwoDPieDoughnutGallery_Load(object sender, EventArgs e)
         {
-            ultraPictureBox2.Image = Image.FromFile(Config.ImagePath + "\\Gallery\\Pyramid.png");
-            ultraPictureBox3.Image = Image.FromFile(Config.ImagePath + "\\Gallery\\Funnel.png");
+            ultraPictureBox2.Image = Image.FromFile(Config.ImagePath + "/Gallery/Pyramid.png");
+            ultraPictureBox3.Image = Image.FromFile(Config.ImagePath + "/Gallery/Funnel.png");
         }
 
         #region picturepanel_MouseEnter

@@ -13,7 +13,7 @@ namespace ChartSamplesExplorerCS.Gallery
 
 		private void TwoDGanttGallery_Load(object sender, EventArgs e)
 		{
-            this.ultraPictureBox1.Image = Image.FromFile(Config.ImagePath + @"\Gallery\Gantt.png");
+            this.ultraPictureBox1.Image = Image.FromFile(Config.ImagePath + @"/Gallery/Gantt.png");
 		}
 
 		#region Picturepanel events

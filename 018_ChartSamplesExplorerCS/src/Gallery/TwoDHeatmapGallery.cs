@@ -13,7 +13,7 @@ namespace ChartSamplesExplorerCS.Gallery
 
         private void TwoDHeatmapGallery_Load(object sender, EventArgs e)
         {
-            this.ultraPictureBox1.Image = Image.FromFile(Config.ImagePath + @"\Gallery\Heatmap.png");
+            this.ultraPictureBox1.Image = Image.FromFile(Config.ImagePath + @"/Gallery/Heatmap.png");
         }
 
         #region Picturepanel events

@@ -216,9 +216,9 @@ namespace ChartSamplesExplorerCS.Gallery
         /// </summary>
         private void TwoDPieDoughnutGallery_Load(object sender, EventArgs e)
         {
-            ultraPictureBox2.Image = Image.FromFile(Config.ImagePath + "\\Gallery\\ConcentricDoughnut.png");
-            ultraPictureBox3.Image = Image.FromFile(Config.ImagePath + "\\Gallery\\Doughnut.png");
-            ultraPictureBox1.Image = Image.FromFile(Config.ImagePath + "\\Gallery\\Pie.png");
+            ultraPictureBox2.Image = Image.FromFile(Config.ImagePath + "/Gallery/ConcentricDoughnut.png");
+            ultraPictureBox3.Image = Image.FromFile(Config.ImagePath + "/Gallery/Doughnut.png");
+            ultraPictureBox1.Image = Image.FromFile(Config.ImagePath + "/Gallery/Pie.png");
         }
 
         #region picturepanel_MouseEnter

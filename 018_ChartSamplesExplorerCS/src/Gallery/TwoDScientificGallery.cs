@@ -106,7 +106,7 @@ namespace ChartSamplesExplorerCS.Gallery
         {
             // The image is read from Config.ImagePath at load time, so Image.FromFile throws here
             // if the file is missing.
-            this.ultraPictureBox1.Image = Image.FromFile(Config.ImagePath + "\\Gallery\\Polar.png");            
+            this.ultraPictureBox1.Image = Image.FromFile(Config.ImagePath + "/Gallery/Polar.png");            
         }
 
         private void picturepanel_MouseEnter(object sender, EventArgs e)

@@ -227,10 +227,10 @@ namespace ChartSamplesExplorerCS.Gallery
             // Each image must show the sample named by its box's Tag: 4 probability, 3 radar, 2
             // box chart, 1 Pareto. File names differ from the Tags, for example BoxWhisker.png for
             // BoxChart.
-            this.ultraPictureBox4.Image = Image.FromFile(Config.ImagePath + "\\Gallery\\Probability.png");
-            this.ultraPictureBox3.Image = Image.FromFile(Config.ImagePath + "\\Gallery\\Radar.png");
-            this.ultraPictureBox2.Image = Image.FromFile(Config.ImagePath + "\\Gallery\\BoxWhisker.png");
-            this.ultraPictureBox1.Image = Image.FromFile(Config.ImagePath + "\\Gallery\\Pareto.png");
+            this.ultraPictureBox4.Image = Image.FromFile(Config.ImagePath + "/Gallery/Probability.png");
+            this.ultraPictureBox3.Image = Image.FromFile(Config.ImagePath + "/Gallery/Radar.png");
+            this.ultraPictureBox2.Image = Image.FromFile(Config.ImagePath + "/Gallery/BoxWhisker.png");
+            this.ultraPictureBox1.Image = Image.FromFile(Config.ImagePath + "/Gallery/Pareto.png");
         }
 
         private void picturepanel_MouseEnter(object sender, EventArgs e)

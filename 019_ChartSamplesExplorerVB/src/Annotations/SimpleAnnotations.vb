@@ -26,7 +26,7 @@ Public Class SimpleAnnotations
 		Me.ultraChart1.Data.DataSource = Config.ChartDataSet.BubbleScatterData
 		' The bubble data is bound only after the source is assigned.
 		Me.ultraChart1.Data.DataBind()
-		Me.ultraChart1.BackgroundImage = System.Drawing.Image.FromFile(Config.ImagePath & "\chart_gray_bg.jpg")
+		Me.ultraChart1.BackgroundImage = System.Drawing.Image.FromFile(Config.ImagePath & "/chart_gray_bg.jpg")
 
 		'====================================================================
 		'First Annotation

@@ -172,7 +172,7 @@ Partial Public Class AxisLabelLayout
 
         ' Image.FromFile throws if the file is missing under Config.ImagePath, and the file stays
         ' open while the image is in use.
-        ultraChart1.BackgroundImage = Image.FromFile(Config.ImagePath + "\chart_gray_bg.jpg")
+        ultraChart1.BackgroundImage = Image.FromFile(Config.ImagePath + "/chart_gray_bg.jpg")
 
 		'Populate comboboxes with AxisLabelLayout behavior types
         For Each behavior As AxisLabelLayoutBehaviors In [Enum].GetValues(GetType(AxisLabelLayoutBehaviors))
@@ -211,7 +211,7 @@ Partial Public Class AxisLabelLayout
         ultraChart2.Data.DataSource = ChartSamplesExplorerVB.Config.ChartDataSet.BarColumnData
 		ultraChart2.Data.DataBind()
 
-        ultraChart2.BackgroundImage = Image.FromFile(Config.ImagePath + "\chart_gray_bg.jpg")
+        ultraChart2.BackgroundImage = Image.FromFile(Config.ImagePath + "/chart_gray_bg.jpg")
 
 		'Populate comboboxes with AxisLabelLayout behavior types
         For Each behavior As AxisLabelLayoutBehaviors In [Enum].GetValues(GetType(AxisLabelLayoutBehaviors))
@@ -243,7 +243,7 @@ Partial Public Class AxisLabelLayout
         ultraChart3.Data.DataSource = ChartSamplesExplorerVB.Config.ChartDataSet.BarColumnData
 		ultraChart3.Data.DataBind()
 
-        ultraChart3.BackgroundImage = Image.FromFile(Config.ImagePath + "\chart_gray_bg.jpg")
+        ultraChart3.BackgroundImage = Image.FromFile(Config.ImagePath + "/chart_gray_bg.jpg")
 
 		'Populate comboboxes with AxisLabelLayout behavior types
         For Each behavior As AxisLabelLayoutBehaviors In [Enum].GetValues(GetType(AxisLabelLayoutBehaviors))
@@ -275,7 +275,7 @@ Partial Public Class AxisLabelLayout
         ultraChart4.Data.DataSource = ChartSamplesExplorerVB.Config.ChartDataSet.BarColumnData
         ultraChart4.Data.DataBind()
 
-        ultraChart4.BackgroundImage = Image.FromFile(Config.ImagePath + "\chart_gray_bg.jpg")
+        ultraChart4.BackgroundImage = Image.FromFile(Config.ImagePath + "/chart_gray_bg.jpg")
 
         'Populate comboboxes with AxisLabelLayout behavior types
         For Each behavior As AxisLabelLayoutBehaviors In [Enum].GetValues(GetType(AxisLabelLayoutBehaviors))

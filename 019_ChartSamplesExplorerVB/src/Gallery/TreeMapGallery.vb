@@ -11,9 +11,9 @@ Partial Public Class TreeMapGallery
 	Private Sub TreeMapGallery_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
 		' Image.FromFile throws on a missing file and keeps the file locked while the image is
 		' held.
-		Me.ultraPictureBox5.Image = Image.FromFile(Config.ImagePath + "\Gallery\TreeMap.png")
-		Me.ultraPictureBox4.Image = Image.FromFile(Config.ImagePath + "\Gallery\TreeMapStyles.png")
-		Me.ultraPictureBox3.Image = Image.FromFile(Config.ImagePath + "\Gallery\TreeMapDrillDown.png")
+		Me.ultraPictureBox5.Image = Image.FromFile(Config.ImagePath + "/Gallery/TreeMap.png")
+		Me.ultraPictureBox4.Image = Image.FromFile(Config.ImagePath + "/Gallery/TreeMapStyles.png")
+		Me.ultraPictureBox3.Image = Image.FromFile(Config.ImagePath + "/Gallery/TreeMapDrillDown.png")
 
 	End Sub
 

@@ -107,10 +107,10 @@ Namespace Gallery
 			' Each image must match its box's Tag: box 5 is AreaChart, 4 AreaSplineChart, 3
 			' StackedAreaChart, 2 StepAreaChart. Image.FromFile keeps the file locked while the
 			' image lives.
-			ultraPictureBox5.Image = Image.FromFile(Config.ImagePath & "\Gallery\Area.png")
-			ultraPictureBox4.Image = Image.FromFile(Config.ImagePath & "\Gallery\SplineArea.png")
-			ultraPictureBox3.Image = Image.FromFile(Config.ImagePath & "\Gallery\StackedArea.png")
-			ultraPictureBox2.Image = Image.FromFile(Config.ImagePath & "\Gallery\StepArea.png")
+			ultraPictureBox5.Image = Image.FromFile(Config.ImagePath & "/Gallery/Area.png")
+			ultraPictureBox4.Image = Image.FromFile(Config.ImagePath & "/Gallery/SplineArea.png")
+			ultraPictureBox3.Image = Image.FromFile(Config.ImagePath & "/Gallery/StackedArea.png")
+			ultraPictureBox2.Image = Image.FromFile(Config.ImagePath & "/Gallery/StepArea.png")
 
 		End Sub
 	End Class

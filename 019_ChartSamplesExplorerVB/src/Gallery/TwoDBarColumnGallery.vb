@@ -103,10 +103,10 @@ Public Partial Class TwoDBarColumnGallery
 	Private Sub TwoDBarColumnGallery_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Each file must match the Tag of its box, e.g. StackedColumn.png with
         ' "StackedColumnChart". A missing file throws here during Load.
-        ultraPictureBox4.Image = Image.FromFile(Config.ImagePath + "\Gallery\StackedColumn.png")
-        ultraPictureBox3.Image = Image.FromFile(Config.ImagePath + "\Gallery\StackedBar.png")
-        ultraPictureBox2.Image = Image.FromFile(Config.ImagePath + "\Gallery\Column.png")
-        ultraPictureBox1.Image = Image.FromFile(Config.ImagePath + "\Gallery\Bar.png")
+        ultraPictureBox4.Image = Image.FromFile(Config.ImagePath + "/Gallery/StackedColumn.png")
+        ultraPictureBox3.Image = Image.FromFile(Config.ImagePath + "/Gallery/StackedBar.png")
+        ultraPictureBox2.Image = Image.FromFile(Config.ImagePath + "/Gallery/Column.png")
+        ultraPictureBox1.Image = Image.FromFile(Config.ImagePath + "/Gallery/Bar.png")
     End Sub
 End Class
 End Namespace

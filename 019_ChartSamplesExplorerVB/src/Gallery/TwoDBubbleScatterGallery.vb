@@ -108,8 +108,8 @@ Partial Public Class TwoDBubbleScatterGallery
     Private Sub TwoDBubbleScatterGallery_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' Image.FromFile keeps the file open while the image is in use. A missing file throws out
         ' of Load.
-        Me.ultraPictureBox2.Image = System.Drawing.Image.FromFile(Config.ImagePath & "\Gallery\Bubble.png")
-        Me.ultraPictureBox1.Image = System.Drawing.Image.FromFile(Config.ImagePath & "\Gallery\Scatter.png")
+        Me.ultraPictureBox2.Image = System.Drawing.Image.FromFile(Config.ImagePath & "/Gallery/Bubble.png")
+        Me.ultraPictureBox1.Image = System.Drawing.Image.FromFile(Config.ImagePath & "/Gallery/Scatter.png")
     End Sub
 End Class
 End Namespace

@@ -81,17 +81,17 @@ Namespace Gallery
 				' All loads share one Try, so the first missing file stops the loading. Tiles set
 				' before it keep their image, and tiles after it stay blank. Only
 				' FileNotFoundException is caught here.
-				Me.ultraPictureBox1.Image = Image.FromFile(Config.ImagePath & "\Gallery\Column.png")
-				Me.ultraPictureBox2.Image = Image.FromFile(Config.ImagePath & "\Gallery\Funnel.png")
-				Me.ultraPictureBox3.Image = Image.FromFile(Config.ImagePath & "\Gallery\Pie.png")
-				Me.ultraPictureBox4.Image = Image.FromFile(Config.ImagePath & "\Gallery\Heatmap.png")
-				Me.ultraPictureBox5.Image = Image.FromFile(Config.ImagePath & "\Gallery\Gantt.png")
-				Me.ultraPictureBox6.Image = Image.FromFile(Config.ImagePath & "\Gallery\Polar.png")
-				Me.ultraPictureBox7.Image = Image.FromFile(Config.ImagePath & "\Gallery\BoxWhisker.png")
-				Me.ultraPictureBox8.Image = Image.FromFile(Config.ImagePath & "\Gallery\Candle.png")
-				Me.ultraPictureBox9.Image = Image.FromFile(Config.ImagePath & "\Gallery\StackedSpline.png")
-				Me.ultraPictureBox10.Image = Image.FromFile(Config.ImagePath & "\Gallery\Bubble.png")
-				Me.ultraPictureBox11.Image = Image.FromFile(Config.ImagePath & "\Gallery\StackedSplineArea.png")
+				Me.ultraPictureBox1.Image = Image.FromFile(Config.ImagePath & "/Gallery/Column.png")
+				Me.ultraPictureBox2.Image = Image.FromFile(Config.ImagePath & "/Gallery/Funnel.png")
+				Me.ultraPictureBox3.Image = Image.FromFile(Config.ImagePath & "/Gallery/Pie.png")
+				Me.ultraPictureBox4.Image = Image.FromFile(Config.ImagePath & "/Gallery/Heatmap.png")
+				Me.ultraPictureBox5.Image = Image.FromFile(Config.ImagePath & "/Gallery/Gantt.png")
+				Me.ultraPictureBox6.Image = Image.FromFile(Config.ImagePath & "/Gallery/Polar.png")
+				Me.ultraPictureBox7.Image = Image.FromFile(Config.ImagePath & "/Gallery/BoxWhisker.png")
+				Me.ultraPictureBox8.Image = Image.FromFile(Config.ImagePath & "/Gallery/Candle.png")
+				Me.ultraPictureBox9.Image = Image.FromFile(Config.ImagePath & "/Gallery/StackedSpline.png")
+				Me.ultraPictureBox10.Image = Image.FromFile(Config.ImagePath & "/Gallery/Bubble.png")
+				Me.ultraPictureBox11.Image = Image.FromFile(Config.ImagePath & "/Gallery/StackedSplineArea.png")
 			Catch ex As FileNotFoundException
 			End Try
 		End Sub

@@ -114,7 +114,7 @@ Public Partial Class TwoDFinancialGallery
     #Region "Form Load and View Mode"
     Private Sub TwoDFinancialGallery_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' ScaleImage is Never, so the image is shown at its file size.
-        Me.ultraPictureBox1.Image = Image.FromFile(Config.ImagePath + "\Gallery\Candle.png")
+        Me.ultraPictureBox1.Image = Image.FromFile(Config.ImagePath + "/Gallery/Candle.png")
     End Sub
     #End Region
 End Class

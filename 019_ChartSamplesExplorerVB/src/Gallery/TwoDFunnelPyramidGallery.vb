@@ -11,8 +11,8 @@ Public Partial Class TwoDFunnelPyramidGallery
 
     Private Sub TwoDPieDoughnutGallery_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		' The files are read on each load. A missing file throws here and stops the load.
-		ultraPictureBox2.Image = Image.FromFile(Config.ImagePath & "\Gallery\Pyramid.png")
-		ultraPictureBox3.Image = Image.FromFile(Config.ImagePath & "\Gallery\Funnel.png")
+		ultraPictureBox2.Image = Image.FromFile(Config.ImagePath & "/Gallery/Pyramid.png")
+		ultraPictureBox3.Image = Image.FromFile(Config.ImagePath & "/Gallery/Funnel.png")
     End Sub
     Private Sub picturepanel_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ultraPictureBox2.MouseEnter, label1.MouseEnter, ultraPictureBox3.MouseEnter, label2.MouseEnter
         Me.Cursor = System.Windows.Forms.Cursors.Hand

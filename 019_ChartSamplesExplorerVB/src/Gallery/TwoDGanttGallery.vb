@@ -105,7 +105,7 @@ Namespace Gallery
         Private Sub TwoDGanttGallery_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
             ' The thumbnail is loaded at Load from under Config.ImagePath. A missing file throws
             ' outside any Try.
-            ultraPictureBox1.Image = System.Drawing.Image.FromFile(Config.ImagePath + "\Gallery\Gantt.png")
+            ultraPictureBox1.Image = System.Drawing.Image.FromFile(Config.ImagePath + "/Gallery/Gantt.png")
         End Sub
     End Class
 End Namespace

@@ -106,7 +106,7 @@ Partial Public Class TwoDHeatmapGallery
     End Sub
 
     Private Sub TwoDHeatmapGallery_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ultraPictureBox1.Image = System.Drawing.Image.FromFile(Config.ImagePath + "\Gallery\" + "Heatmap.png")
+        ultraPictureBox1.Image = System.Drawing.Image.FromFile(Config.ImagePath + "/Gallery/" + "Heatmap.png")
     End Sub
 End Class
 End Namespace

@@ -132,12 +132,12 @@ Public Class TwoDLineSplineGallery
     Private Sub TwoDLineSplineGallery_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Image.FromFile throws if the file is missing or not a valid image. Nothing here catches
         ' it, so it surfaces from Load. The file also stays open while the image is in use.
-        ultraPictureBox6.Image = Image.FromFile(ChartSamplesExplorerVB.Config.ImagePath & "\Gallery\StepLine.png")
-        ultraPictureBox5.Image = Image.FromFile(ChartSamplesExplorerVB.Config.ImagePath & "\Gallery\LineScatter.png")
-        ultraPictureBox4.Image = Image.FromFile(ChartSamplesExplorerVB.Config.ImagePath & "\Gallery\StackedSpline.png")
-        ultraPictureBox3.Image = Image.FromFile(ChartSamplesExplorerVB.Config.ImagePath & "\Gallery\StackedLine.png")
-        ultraPictureBox2.Image = Image.FromFile(ChartSamplesExplorerVB.Config.ImagePath & "\Gallery\Spline.png")
-        ultraPictureBox1.Image = Image.FromFile(ChartSamplesExplorerVB.Config.ImagePath & "\Gallery\Line.png")
+        ultraPictureBox6.Image = Image.FromFile(ChartSamplesExplorerVB.Config.ImagePath & "/Gallery/StepLine.png")
+        ultraPictureBox5.Image = Image.FromFile(ChartSamplesExplorerVB.Config.ImagePath & "/Gallery/LineScatter.png")
+        ultraPictureBox4.Image = Image.FromFile(ChartSamplesExplorerVB.Config.ImagePath & "/Gallery/StackedSpline.png")
+        ultraPictureBox3.Image = Image.FromFile(ChartSamplesExplorerVB.Config.ImagePath & "/Gallery/StackedLine.png")
+        ultraPictureBox2.Image = Image.FromFile(ChartSamplesExplorerVB.Config.ImagePath & "/Gallery/Spline.png")
+        ultraPictureBox1.Image = Image.FromFile(ChartSamplesExplorerVB.Config.ImagePath & "/Gallery/Line.png")
 
     End Sub
 End Class

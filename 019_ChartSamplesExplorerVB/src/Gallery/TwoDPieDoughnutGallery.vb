@@ -125,9 +125,9 @@ Partial Public Class TwoDPieDoughnutGallery
 
         ' Image.FromFile keeps each file locked while its image is alive. A missing file throws
         ' here, and the exception is not caught, so the form fails to load.
-        Me.ultraPictureBox2.Image = Image.FromFile([String].Concat(Config.ImagePath, "\Gallery\ConcentricDoughnut.png"))
-        Me.ultraPictureBox3.Image = Image.FromFile([String].Concat(Config.ImagePath, "\Gallery\Doughnut.png"))
-        Me.ultraPictureBox1.Image = Image.FromFile([String].Concat(Config.ImagePath, "\Gallery\Pie.png"))
+        Me.ultraPictureBox2.Image = Image.FromFile([String].Concat(Config.ImagePath, "/Gallery/ConcentricDoughnut.png"))
+        Me.ultraPictureBox3.Image = Image.FromFile([String].Concat(Config.ImagePath, "/Gallery/Doughnut.png"))
+        Me.ultraPictureBox1.Image = Image.FromFile([String].Concat(Config.ImagePath, "/Gallery/Pie.png"))
     End Sub
 
 End Class

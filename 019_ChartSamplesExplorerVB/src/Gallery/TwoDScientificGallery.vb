@@ -108,7 +108,7 @@ Partial Public Class TwoDScientificGallery
 
     Private Sub TwoDScientificGallery_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' FromFile throws if the image is absent, and nothing in Load handles it.
-        ultraPictureBox1.Image = System.Drawing.Image.FromFile(Config.ImagePath + "\Gallery\Polar.png")
+        ultraPictureBox1.Image = System.Drawing.Image.FromFile(Config.ImagePath + "/Gallery/Polar.png")
 
     End Sub
 

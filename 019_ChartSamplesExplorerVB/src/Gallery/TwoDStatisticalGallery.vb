@@ -129,10 +129,10 @@ Partial Public Class TwoDStatisticalGallery
 
         ' Image.FromFile throws if a file is missing, which fails the Load handler. It also keeps
         ' the file locked while the image is in use.
-        ultraPictureBox4.Image = Image.FromFile(Config.ImagePath & "\Gallery\Probability.png")
-        ultraPictureBox3.Image = Image.FromFile(Config.ImagePath & "\Gallery\Radar.png")
-        ultraPictureBox2.Image = Image.FromFile(Config.ImagePath & "\Gallery\BoxWhisker.png")
-        ultraPictureBox1.Image = Image.FromFile(Config.ImagePath & "\Gallery\Pareto.png")
+        ultraPictureBox4.Image = Image.FromFile(Config.ImagePath & "/Gallery/Probability.png")
+        ultraPictureBox3.Image = Image.FromFile(Config.ImagePath & "/Gallery/Radar.png")
+        ultraPictureBox2.Image = Image.FromFile(Config.ImagePath & "/Gallery/BoxWhisker.png")
+        ultraPictureBox1.Image = Image.FromFile(Config.ImagePath & "/Gallery/Pareto.png")
     End Sub
 End Class
 End Namespace

@@ -9,5 +9,15 @@ namespace SamplesBrowser.CreationFilters
 		/// Whether the tile view is zoomed out; flipped each time the expansion indicator is used.
 		/// </summary>
 		public bool Zoomed { get; set; }
+
+		/// <summary>The stand-in controls create no child elements, so there is nothing to change.</summary>
+		public bool BeforeCreateChildElements(UIElement parent)
+		{
+			return false;
+		}
+
+		public void AfterCreateChildElements(UIElement parent)
+		{
+		}
 	}
 }

@@ -4,5 +4,15 @@ using Infragistics.Win;
 namespace SamplesBrowser.CreationFilters
 {
 	internal class UltraToolbarsManagerCreationFilter : IUIElementCreationFilter
-	{	}
+	{
+		/// <summary>The stand-in controls create no child elements, so there is nothing to change.</summary>
+		public bool BeforeCreateChildElements(UIElement parent)
+		{
+			return false;
+		}
+
+		public void AfterCreateChildElements(UIElement parent)
+		{
+		}
+	}
 }

@@ -32,6 +32,7 @@ namespace Infragistics.Win
         public ImageBackgroundOrigin ImageBackgroundOrigin { get; set; }
         public Color BorderColor3DBase { get; set; }
         public Color BackColor { get; set; }
+        public Color BackColorDisabled { get; set; }
         public Color BorderColor { get; set; }
         public Alpha BorderAlpha { get; set; }
         private object image;

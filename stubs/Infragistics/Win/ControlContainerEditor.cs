@@ -7,5 +7,8 @@ namespace Infragistics.Win
 	{
 		/// <summary>The control drawn for the values (null: the value's text is shown).</summary>
 		public Control RenderingControl { get; set; }
+
+		/// <summary>The value the rendering control shows (a derived editor passes it to its control).</summary>
+		protected virtual object RendererValue { get; set; }
 	}
 }

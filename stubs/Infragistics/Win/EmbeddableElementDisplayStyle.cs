@@ -5,5 +5,8 @@ namespace Infragistics.Win
 	{
 		Default,
 		VisualStudio2005,
+		Standard,
+		Office2000,
+		OfficeXP,
 	}
 }

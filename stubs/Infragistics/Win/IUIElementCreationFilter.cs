@@ -3,5 +3,7 @@ namespace Infragistics.Win
 {
 	public interface IUIElementCreationFilter
 	{
+		bool BeforeCreateChildElements(UIElement parent);
+		void AfterCreateChildElements(UIElement parent);
 	}
 }

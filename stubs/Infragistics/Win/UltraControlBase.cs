@@ -7,6 +7,7 @@ namespace Infragistics.Win
 	{
 		/// <summary>The name of the loaded style library the control takes its styles from.</summary>
 		public string StyleLibraryName { get; set; }
+		public DefaultableBoolean UseOsThemes { get; set; }
 
 		// Tells the control that the DPI it is shown at has changed; the control repaints.
 		public virtual void NotifyDpiChanged()

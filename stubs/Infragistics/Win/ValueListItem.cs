@@ -18,8 +18,24 @@ namespace Infragistics.Win
 		public object DataValue { get; set; }
 		public string DisplayText { get; set; }
 		public string ForceApplyResources { get; set; }
-		/// <summary>Whether the item is the checked one of an option set.</summary>
-		public System.Windows.Forms.CheckState CheckState { get; set; }
+		private System.Windows.Forms.CheckState checkState;
+
+		/// <summary>The collection the item was added to last.</summary>
+		internal ValueListItemsCollection Collection { get; set; }
+
+		/// <summary>Whether the item is the checked one of an option set, or checked in a checked list (a change is reported to its collection).</summary>
+		public System.Windows.Forms.CheckState CheckState
+		{
+			get { return this.checkState; }
+			set
+			{
+				if (this.checkState == value)
+					return;
+				this.checkState = value;
+				if (this.Collection != null && this.Collection.ItemCheckStateChanged != null)
+					this.Collection.ItemCheckStateChanged(this);
+			}
+		}
 
 		/// <summary>The item's appearance, made on first use.</summary>
 		public Appearance Appearance

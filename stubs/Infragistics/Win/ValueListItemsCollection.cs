@@ -5,6 +5,16 @@ namespace Infragistics.Win
 {
 	public class ValueListItemsCollection : Collection<ValueListItem>
 	{
+		/// <summary>Called when an item of the collection changes its CheckState.</summary>
+		internal System.Action<ValueListItem> ItemCheckStateChanged;
+
+		protected override void InsertItem(int index, ValueListItem item)
+		{
+			if (item != null)
+				item.Collection = this;
+			base.InsertItem(index, item);
+		}
+
 		/// <summary>Adds an item whose data value is its display text.</summary>
 		public ValueListItem Add(string displayText)
 		{

@@ -55,6 +55,8 @@ namespace CheckBoxOptionSetGlyphs.Tests
         public void CheckingAnEditor_ShowsItsStateAsItsText()
         {
             UltraCheckEditor check = this.Find<UltraCheckEditor>("chk2");
+            check.CheckState = CheckState.Unchecked;
+            Assert.Equal("Unchecked", check.Text);
             check.CheckState = CheckState.Indeterminate;
             Assert.Equal("Indeterminate", check.Text);
         }

@@ -31,6 +31,9 @@ namespace Infragistics.Documents.Excel
 
 		public WorkbookFormat CurrentFormat { get; private set; }
 		public CellReferenceMode CellReferenceMode { get; set; } = CellReferenceMode.A1;
+
+		/// <summary>Kept as set (the calculation engine does not iterate circular references).</summary>
+		public bool IterativeCalculationsEnabled { get; set; }
 		public NamedReferenceCollection NamedReferences { get; } = new NamedReferenceCollection();
 
 		/// <summary>The number of columns a worksheet has in the workbook's format.</summary>

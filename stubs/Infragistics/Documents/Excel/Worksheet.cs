@@ -8,6 +8,7 @@ namespace Infragistics.Documents.Excel
 		internal Worksheet(string name)
 		{
 			this.Name = name;
+			this.rows.Worksheet = this;
 		}
 
 		public string Name { get; set; }

@@ -3,7 +3,33 @@ namespace Infragistics.Documents.Excel
 {
 	public class WorksheetCell
 	{
-		public object Value { get; set; }
+		private object value;
+
+		/// <summary>The value set; for a cell with a formula, the formula's calculated value.</summary>
+		public object Value
+		{
+			get { return this.Formula != null ? Formula.Calculate(this) : this.value; }
+			set
+			{
+				this.value = value;
+				this.Formula = null;
+			}
+		}
+
+		/// <summary>The row the cell belongs to.</summary>
+		internal WorksheetRow Row { get; set; }
+
+		internal int ColumnIndex { get; set; }
+
+		/// <summary>The formula applied to the cell (null for a plain value).</summary>
+		public Formula Formula { get; private set; }
+
+		/// <summary>Gives the cell the formula, in the reference mode of the cell's workbook.</summary>
+		public void ApplyFormula(string value)
+		{
+			Workbook workbook = this.Row.Worksheet.Workbook;
+			this.Formula = Formula.Parse(value, workbook != null ? workbook.CellReferenceMode : CellReferenceMode.A1);
+		}
 
 		public string GetText()
 		{

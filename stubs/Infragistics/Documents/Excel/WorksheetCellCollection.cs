@@ -13,10 +13,13 @@ namespace Infragistics.Documents.Excel
 			{
 				WorksheetCell cell;
 				if (!this.cells.TryGetValue(index, out cell))
-					this.cells[index] = cell = new WorksheetCell();
+					this.cells[index] = cell = new WorksheetCell { Row = this.Row, ColumnIndex = index };
 				return cell;
 			}
 		}
+
+		/// <summary>The row the cells belong to.</summary>
+		internal WorksheetRow Row { get; set; }
 
 		/// <summary>The cells made so far with their column indexes.</summary>
 		internal IEnumerable<KeyValuePair<int, WorksheetCell>> Entries

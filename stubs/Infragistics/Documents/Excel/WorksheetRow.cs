@@ -8,7 +8,11 @@ namespace Infragistics.Documents.Excel
 		internal WorksheetRow(int index)
 		{
 			this.Index = index;
+			this.cells.Row = this;
 		}
+
+		/// <summary>The worksheet the row belongs to.</summary>
+		public Worksheet Worksheet { get; internal set; }
 
 		public int Index { get; private set; }
 

@@ -14,10 +14,13 @@ namespace Infragistics.Documents.Excel
 			{
 				WorksheetRow row;
 				if (!this.rows.TryGetValue(index, out row))
-					this.rows[index] = row = new WorksheetRow(index);
+					this.rows[index] = row = new WorksheetRow(index) { Worksheet = this.Worksheet };
 				return row;
 			}
 		}
+
+		/// <summary>The worksheet the rows belong to.</summary>
+		internal Worksheet Worksheet { get; set; }
 
 		/// <summary>The row, or null when it has not been made.</summary>
 		public WorksheetRow GetIfCreated(int index)

@@ -17,5 +17,14 @@ namespace Infragistics.Win.DataVisualization
         public HorizontalAlignment LabelHorizontalAlignment { get; set; }
         public VerticalAlignment LabelVerticalAlignment { get; set; }
         public AxisLabelsLocation LabelLocation { get; set; }
+        public bool IsInverted { get; set; }
+        /// <summary>The axis this one crosses, at CrossingValue on that axis's scale.</summary>
+        public Axis CrossingAxis { get; set; }
+        public object CrossingValue { get; set; }
+        public string Title { get; set; }
+        public AxisTitlePosition TitlePosition { get; set; }
+        public double TitleAngle { get; set; }
+        public Brush MajorStroke { get; set; }
+        public double MajorStrokeThickness { get; set; }
     }
 }

@@ -4,6 +4,9 @@ namespace Infragistics.Win.DataVisualization
     public enum AxisLabelsLocation
     {
         OutsideBottom,
-        OutsideRight
+        OutsideRight,
+        InsideBottom,
+        OutsideTop,
+        OutsideLeft,
     }
 }

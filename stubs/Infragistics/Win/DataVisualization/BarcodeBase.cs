@@ -44,5 +44,16 @@ namespace Infragistics.Win.DataVisualization
         public double WidthToHeightRatio { get; set; }
         public double XDimension { get; set; }
         public BarsFillMode BarsFillMode { get; set; }
+
+        // Kept as a number so that a barcode loads where WPF (PresentationCore) is missing (Mono);
+        // only reading or setting Stretch needs it there.
+        private int stretch;
+
+        /// <summary>How the barcode fills its area (WPF's Stretch).</summary>
+        public System.Windows.Media.Stretch Stretch
+        {
+            get { return (System.Windows.Media.Stretch)stretch; }
+            set { stretch = (int)value; Invalidate(); }
+        }
     }
 }

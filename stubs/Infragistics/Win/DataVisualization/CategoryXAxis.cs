@@ -6,6 +6,11 @@ namespace Infragistics.Win.DataVisualization
         /// <summary>The member path of the category labels.</summary>
         public string Label { get; set; }
         public object DataSource { get; set; }
+
+        /// <summary>Asks the axis to draw its labels again (the stand-in draws nothing).</summary>
+        public void RenderAxis()
+        {
+        }
         public double Interval { get; set; }
         public bool UseClusteringMode { get; set; }
     }

@@ -8,5 +8,11 @@ namespace Infragistics.Win.DataVisualization
         public NumericYAxis YAxis { get; set; }
         public MarkerType MarkerType { get; set; }
         public UnknownValuePlotting UnknownValuePlotting { get; set; }
+        public TrendLineType TrendLineType { get; set; }
+
+        public override bool IsCategory
+        {
+            get { return true; }
+        }
     }
 }

@@ -8,5 +8,7 @@ namespace Infragistics.Win.DataVisualization
         public double EndValue { get; set; }
         public Brush Brush { get; set; }
         public Brush Outline { get; set; }
+        public double OuterStartExtent { get; set; }
+        public double OuterEndExtent { get; set; }
     }
 }

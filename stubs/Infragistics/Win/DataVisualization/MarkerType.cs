@@ -4,6 +4,8 @@ namespace Infragistics.Win.DataVisualization
     public enum MarkerType
     {
         None,
-        Circle
+        Circle,
+        Unset,
+        Automatic
     }
 }

@@ -1,7 +1,7 @@
 // Stand-in for the vendor control library (not its code): a horizontal axis of numbers.
 namespace Infragistics.Win.DataVisualization
 {
-    public class NumericXAxis : Axis
+    public class NumericXAxis : NumericAxisBase
     {
     }
 }

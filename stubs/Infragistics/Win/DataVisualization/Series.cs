@@ -10,6 +10,25 @@ namespace Infragistics.Win.DataVisualization
         public Brush Outline { get; set; }
         public bool ShowDefaultTooltip { get; set; }
         public double AreaFillOpacity { get; set; }
+        public string Title { get; set; }
+        public bool IsTransitionInEnabled { get; set; }
+
+        /// <summary>Asks the series to draw its data again (the stand-in draws nothing).</summary>
+        public void RenderSeries(bool animate)
+        {
+        }
+
+        /// <summary>Whether the series plots open/high/low/close values.</summary>
+        public virtual bool IsFinancial
+        {
+            get { return false; }
+        }
+
+        /// <summary>Whether the series plots one value per category.</summary>
+        public virtual bool IsCategory
+        {
+            get { return false; }
+        }
 
         /// <summary>The brush in use (the one set; the stand-in draws nothing and picks no palette brush).</summary>
         public Brush ActualBrush

@@ -13,6 +13,7 @@ namespace Infragistics.Win.DataVisualization
         public string CalloutsLabelMemberPath { get; set; }
         public string CalloutsXMemberPath { get; set; }
         public string CalloutsYMemberPath { get; set; }
+        public System.Collections.ObjectModel.Collection<MarkerType> MarkerTypes { get; } = new System.Collections.ObjectModel.Collection<MarkerType>();
 
         public void BeginInit()
         {

@@ -4,9 +4,25 @@ using System.Windows.Forms;
 
 namespace Infragistics.Win.DataVisualization
 {
-    public class UltraDataChart : Control
+    public class UltraDataChart : Control, System.ComponentModel.ISupportInitialize
     {
         public Collection<Axis> Axes { get; } = new Collection<Axis>();
+        public Collection<Brush> Brushes { get; } = new Collection<Brush>();
+        public Collection<Brush> Outlines { get; } = new Collection<Brush>();
+        public Collection<Brush> MarkerBrushes { get; } = new Collection<Brush>();
+        public Collection<Brush> MarkerOutlines { get; } = new Collection<Brush>();
+        public Point CrosshairPoint { get; set; }
+        public Rectangle PreviewRect { get; set; }
+        public double TitleFontSize { get; set; }
+
+        public void BeginInit()
+        {
+        }
+
+        public void EndInit()
+        {
+        }
+
         public Collection<Series> Series { get; } = new Collection<Series>();
         public Brush PlotAreaBackground { get; set; }
         public Brush DefaultAxisMajorStroke { get; set; }

@@ -29,6 +29,8 @@ namespace Infragistics.Win.DataVisualization
         public double BackingOuterExtent { get; set; }
         public double TickStartExtent { get; set; }
         public double TickEndExtent { get; set; }
+        public double MinorTickEndExtent { get; set; }
+        public Brush ScaleBrush { get; set; }
         public double LabelExtent { get; set; }
 
         public Collection<LinearGraphRange> Ranges { get; } = new Collection<LinearGraphRange>();

@@ -1,4 +1,5 @@
 // Stand-in for the vendor control library (not its code): a group box that can be collapsed to its header (keeps its settings; shown as a plain group box).
+using System;
 using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
@@ -8,6 +9,8 @@ namespace Infragistics.Win.Misc
 {
 	public class UltraExpandableGroupBox : GroupBox, ISupportInitialize
 	{
+		public event EventHandler ExpandedStateChanged;
+
 		private readonly Insets contentPadding = new Insets();
 
 		public Insets ContentPadding

@@ -6,6 +6,9 @@ namespace Infragistics.Win.Misc
 {
 	public class UltraGroupBox : GroupBox, ISupportInitialize
 	{
+		public new GroupBoxBorderStyle BorderStyle { get; set; }
+		public Appearance HeaderAppearance { get; set; }
+
 		public void BeginInit() { }
 		public void EndInit() { }
 	}

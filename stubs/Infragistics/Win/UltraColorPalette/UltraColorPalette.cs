@@ -10,6 +10,9 @@ namespace Infragistics.Win.UltraColorPalette
 			get { return this.paletteInfo; }
 		}
 
+		public System.Drawing.Color Color { get; set; }
+		public System.Drawing.Color SecondaryColor { get; set; }
+
 		public ColorComponents ColorComponentsResolved
 		{
 			get { return this.paletteInfo.ColorComponents; }

@@ -12,7 +12,13 @@ namespace Infragistics.Win.UltraWinDataSource
 			this.DataType = dataType;
 		}
 
-		public UltraDataBand Band { get; private set; }
+		/// <summary>A column the designer makes; it joins a band when added to the band's columns.</summary>
+		public UltraDataColumn(string key)
+			: this(null, key, typeof(string))
+		{
+		}
+
+		public UltraDataBand Band { get; internal set; }
 
 		public string Key { get; set; }
 

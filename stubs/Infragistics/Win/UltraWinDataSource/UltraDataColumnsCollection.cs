@@ -48,6 +48,16 @@ namespace Infragistics.Win.UltraWinDataSource
 			return column;
 		}
 
+		/// <summary>Adds the designer's columns (UltraDataColumn objects) to this band.</summary>
+		public void AddRange(object[] columns)
+		{
+			foreach (UltraDataColumn column in columns)
+			{
+				column.Band = this.band;
+				this.columns.Add(column);
+			}
+		}
+
 		public void RemoveAt(int index)
 		{
 			this.columns.RemoveAt(index);

@@ -47,6 +47,12 @@ namespace Infragistics.Win.UltraWinDataSource
 			set { this.values[column.Key] = value; }
 		}
 
+		/// <summary>Sets the value of the cell in the column at the given position of the band.</summary>
+		public void SetCellValue(int columnIndex, object value)
+		{
+			this[this.Band.Columns[columnIndex]] = value;
+		}
+
 		/// <summary>The rows of the given child band under this row.</summary>
 		public UltraDataRowsCollection GetChildRows(string childBandKey)
 		{

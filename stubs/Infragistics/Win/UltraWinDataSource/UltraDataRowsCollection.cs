@@ -54,6 +54,24 @@ namespace Infragistics.Win.UltraWinDataSource
 				this.listChanged(this, new ListChangedEventArgs(ListChangedType.Reset, -1));
 		}
 
+		/// <summary>Adds an empty row; bound lists are told of it.</summary>
+		public UltraDataRow Add()
+		{
+			UltraDataRow row = new UltraDataRow(this);
+			this.rows.Add(row);
+			if (this.listChanged != null)
+				this.listChanged(this, new ListChangedEventArgs(ListChangedType.ItemAdded, this.rows.Count - 1));
+			return row;
+		}
+
+		/// <summary>Removes all rows; bound lists get a reset.</summary>
+		public void Clear()
+		{
+			this.rows.Clear();
+			if (this.listChanged != null)
+				this.listChanged(this, new ListChangedEventArgs(ListChangedType.Reset, -1));
+		}
+
 		internal int IndexOf(UltraDataRow row)
 		{
 			return this.rows.IndexOf(row);

@@ -25,6 +25,9 @@ namespace Infragistics.Win.UltraWinDataSource
 
 		/// <summary>Raised once for each row a SetCount creates, after all of that collection's rows exist.</summary>
 		public event InitializeDataRowEventHandler InitializeDataRow;
+		public event System.EventHandler<RowAddingEventArgs> RowAdding;
+		public event System.EventHandler<RowDeletingEventArgs> RowDeleting;
+		public event System.EventHandler<CellDataUpdatingEventArgs> CellDataUpdating;
 
 		/// <summary>The top band.</summary>
 		public UltraDataBand Band

@@ -6,6 +6,8 @@ namespace Infragistics.Win.UltraWinEditors
 {
     public class UltraCheckEditor : CheckBox, ISupportInitialize
     {
+        public event CancelEventHandler BeforeCheckStateChanged;
+
         public new Infragistics.Win.Appearance Appearance { get; set; } = new Infragistics.Win.Appearance();
 
         /// <summary>Set through CheckState, so that CheckStateChanged is raised along with CheckedChanged as on .NET (Mono's CheckBox raises only CheckedChanged here).</summary>

@@ -20,9 +20,60 @@ namespace Infragistics.Win.UltraWinEditors
 		public event EventHandler ValueChanged;
 		public event EventHandler SelectionChanged;
 
+		/// <summary>Raised when a spin button of the editor is clicked.</summary>
+		public event EventHandler<SpinButtonClickEventArgs> EditorSpinButtonClick;
+
+		private readonly EditorButtonsCollection buttonsLeft = new EditorButtonsCollection();
+
+		/// <summary>The buttons shown left of the text.</summary>
+		public EditorButtonsCollection ButtonsLeft
+		{
+			get { return this.buttonsLeft; }
+		}
+
 		public new ValueListItemsCollection Items
 		{
 			get { return this.items; }
+		}
+
+		private BindableValueList valueList;
+
+		public EditorCheckedListSettings CheckedListSettings { get; } = new EditorCheckedListSettings();
+
+		/// <summary>The list over the editor's items; a change of an item's check state raises its CheckStateChanged, then ValueChanged and SelectionChanged.</summary>
+		public BindableValueList ValueList
+		{
+			get
+			{
+				if (this.valueList == null)
+				{
+					this.valueList = new BindableValueList(this.items);
+					this.items.ItemCheckStateChanged = this.OnItemCheckStateChanged;
+				}
+				return this.valueList;
+			}
+		}
+
+		/// <summary>The checked items, in list order.</summary>
+		public System.Collections.Generic.IList<ValueListItem> CheckedItems
+		{
+			get
+			{
+				System.Collections.Generic.List<ValueListItem> checkedItems = new System.Collections.Generic.List<ValueListItem>();
+				foreach (ValueListItem item in this.items)
+					if (item.CheckState == CheckState.Checked)
+						checkedItems.Add(item);
+				return checkedItems;
+			}
+		}
+
+		private void OnItemCheckStateChanged(ValueListItem item)
+		{
+			this.valueList.OnCheckStateChanged(item);
+			if (this.ValueChanged != null)
+				this.ValueChanged(this, EventArgs.Empty);
+			if (this.SelectionChanged != null)
+				this.SelectionChanged(this, EventArgs.Empty);
 		}
 
 		public new DropDownStyle DropDownStyle { get; set; }
@@ -33,6 +84,7 @@ namespace Infragistics.Win.UltraWinEditors
 		public new Infragistics.Win.AutoCompleteMode AutoCompleteMode { get; set; }
 
 		public ButtonDisplayStyle DropDownButtonDisplayStyle { get; set; }
+		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 
 		public bool Nullable { get; set; } = true;
 
@@ -71,7 +123,7 @@ namespace Infragistics.Win.UltraWinEditors
 			}
 		}
 
-		/// <summary>Setting the text selects the item showing that text.</summary>
+		/// <summary>Setting the text selects the item showing that text (with check boxes: checks it alone).</summary>
 		public override string Text
 		{
 			get { return base.Text; }
@@ -81,14 +133,21 @@ namespace Infragistics.Win.UltraWinEditors
 				for (int i = 0; i < this.items.Count && index < 0; i++)
 					if (string.Equals(this.items[i].DisplayText, value, StringComparison.CurrentCultureIgnoreCase))
 						index = i;
-				if (index >= 0)
+				if (index >= 0 && this.CheckedListSettings.CheckBoxStyle == CheckStyle.CheckBox)
+				{
+					BindableValueList list = this.ValueList;
+					for (int i = 0; i < this.items.Count; i++)
+						this.items[i].CheckState = i == index ? CheckState.Checked : CheckState.Unchecked;
+					base.Text = value;
+				}
+				else if (index >= 0)
 					this.Select(index);
 				else
 					base.Text = value;
 			}
 		}
 
-		/// <summary>The list's elements become the items (data value the element, display text its text).</summary>
+		/// <summary>The list's elements become the items (data value the element, or its ValueMember field; display text its text, or its DisplayMember field).</summary>
 		public new object DataSource
 		{
 			get { return this.dataSource; }
@@ -98,9 +157,27 @@ namespace Infragistics.Win.UltraWinEditors
 				this.items.Clear();
 				if (value is IEnumerable)
 					foreach (object element in (IEnumerable)value)
-						this.items.Add(element, element == null ? string.Empty : element.ToString());
+					{
+						object text = Member(element, this.DisplayMember);
+						this.items.Add(Member(element, this.ValueMember), text == null ? string.Empty : text.ToString());
+					}
 				this.Select(-1);
 			}
+		}
+
+		/// <summary>The element's field of the name, or the element itself when no name is given.</summary>
+		private static object Member(object element, string name)
+		{
+			if (element == null || string.IsNullOrEmpty(name))
+				return element;
+			PropertyDescriptor property = TypeDescriptor.GetProperties(element).Find(name, true);
+			return property == null ? element : property.GetValue(element);
+		}
+
+		/// <summary>Selects no item.</summary>
+		public void Clear()
+		{
+			this.Select(-1);
 		}
 
 		private void Select(int index)
@@ -130,7 +207,16 @@ namespace Infragistics.Win.UltraWinEditors
 		protected override void OnSelectionChangeCommitted(EventArgs e)
 		{
 			base.OnSelectionChangeCommitted(e);
-			if (!this.syncing)
+			if (this.syncing)
+				return;
+			if (this.CheckedListSettings.CheckBoxStyle == CheckStyle.CheckBox && base.SelectedIndex >= 0)
+			{
+				// With check boxes, picking an item toggles its check box.
+				ValueListItem item = this.items[base.SelectedIndex];
+				BindableValueList list = this.ValueList;
+				item.CheckState = item.CheckState == CheckState.Checked ? CheckState.Unchecked : CheckState.Checked;
+			}
+			else
 				this.Select(base.SelectedIndex);
 		}
 

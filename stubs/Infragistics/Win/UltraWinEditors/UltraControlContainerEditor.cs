@@ -20,6 +20,7 @@ namespace Infragistics.Win.UltraWinEditors
 		public Control EditingControl { get; set; }
 		public Control RenderingControl { get; set; }
 		public string RenderingControlPropertyName { get; set; }
+		public string EditingControlPropertyName { get; set; }
 		public EnterEditModeMouseBehavior EnterEditModeMouseBehavior { get; set; }
 		public string Name { get; set; }
 

@@ -28,6 +28,7 @@ namespace Infragistics.Win.UltraWinEditors
 
 		public char PromptChar { get; set; }
 		public ButtonDisplayStyle SpinButtonDisplayStyle { get; set; }
+		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 
 		void ISupportInitialize.BeginInit()
 		{

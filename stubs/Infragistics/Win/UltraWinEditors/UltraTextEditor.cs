@@ -1,4 +1,5 @@
 // Stand-in for the vendor control library (not its code): a text editor (a text box).
+using System;
 using System.ComponentModel;
 using System.Windows.Forms;
 
@@ -6,10 +7,27 @@ namespace Infragistics.Win.UltraWinEditors
 {
 	public class UltraTextEditor : TextBox, ISupportInitialize
 	{
+		public event EventHandler ValueChanged;
+
+		/// <summary>The editor's value is its text.</summary>
+		public object Value
+		{
+			get { return this.Text; }
+			set { this.Text = value == null ? string.Empty : value.ToString(); }
+		}
+
+		protected override void OnTextChanged(EventArgs e)
+		{
+			base.OnTextChanged(e);
+			if (this.ValueChanged != null)
+				this.ValueChanged(this, EventArgs.Empty);
+		}
+
 		public Appearance Appearance { get; set; } = new Appearance();
 		public new UIElementBorderStyle BorderStyle { get; set; }
 		public TextRenderingMode TextRenderingMode { get; set; }
 		public DefaultableBoolean UseOsThemes { get; set; }
+		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 		public IUIElementCreationFilter CreationFilter { get; set; }
 
 		public void BeginInit()

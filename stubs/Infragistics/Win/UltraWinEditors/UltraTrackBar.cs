@@ -29,5 +29,8 @@ namespace Infragistics.Win.UltraWinEditors
 
         public TrackBarViewStyle ViewStyle { get; set; }
         public UIElementButtonStyle ButtonStyle { get; set; }
+        public TrackBarTickmarkSettings TickmarkSettingsMajor { get; } = new TrackBarTickmarkSettings();
+        public TrackBarTickmarkSettings TickmarkSettingsMinor { get; } = new TrackBarTickmarkSettings();
+        public TrackBarMidpointSettings MidpointSettings { get; } = new TrackBarMidpointSettings();
     }
 }

@@ -7,6 +7,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		SmallImagesWithText,
 		LargeImagesWithText,
 		LargeImagesOnly,
-		ControlContainer
+		ControlContainer,
+		Office2007
 	}
 }

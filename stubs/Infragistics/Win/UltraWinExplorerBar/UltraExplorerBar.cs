@@ -27,6 +27,10 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public Size ImageSizeLarge { get; set; }
 		public UltraExplorerBarStyle Style { get; set; }
 		public UltraExplorerBarViewStyle ViewStyle { get; set; }
+		public Appearance Appearance { get; set; }
+		public UIElementBorderStyle BorderStyle { get; set; }
+		public UltraExplorerBarGroupSettings GroupSettings { get; } = new UltraExplorerBarGroupSettings();
+		public int GroupSpacing { get; set; }
 
 		/// <summary>The group whose container is shown; the first group until another is selected.</summary>
 		public UltraExplorerBarGroup SelectedGroup

@@ -11,5 +11,9 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		}
 
 		public GroupStyle Style { get; set; }
+		public int ContainerHeight { get; set; }
+		public DefaultableBoolean AllowDrag { get; set; }
+		public DefaultableBoolean ShowExpansionIndicator { get; set; }
+		public ItemAreaInnerMargins ItemAreaInnerMargins { get; } = new ItemAreaInnerMargins();
 	}
 }

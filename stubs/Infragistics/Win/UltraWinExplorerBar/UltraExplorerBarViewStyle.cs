@@ -8,6 +8,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		XP,
 		Office2000,
 		Office2003,
-		Office2007
+		Office2007,
+		OutlookExpress
 	}
 }

@@ -10,5 +10,11 @@ namespace Infragistics.Win.UltraWinForm
         Office2010Black,
         Ribbon,
         WindowsVista,
+        Office2013,
+        ApplicationForm,
+        OptionSet2010,
+        Standard,
+        Custom,
+        Popup,
     }
 }

@@ -4,6 +4,7 @@ namespace Infragistics.Win.UltraWinGrid
 	public class ColumnHeader : HeaderBase
 	{
 		public int VisiblePosition { get; set; }
+		public TextOrientationInfo TextOrientation { get; set; }
 
 		/// <summary>The column this header heads.</summary>
 		public UltraGridColumn Column { get; internal set; }

@@ -3,6 +3,7 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public enum ColumnStyle
 	{
+		Default,
 		DropDownList,
 		Button
 	}

@@ -9,6 +9,24 @@ namespace Infragistics.Win.UltraWinGrid
 			this.CompareValue = compareValue;
 		}
 
+		protected FilterCondition()
+		{
+		}
+
+		public FilterCondition(FilterComparisionOperator comparisionOperator, object compareValue)
+		{
+			this.ComparisionOperator = comparisionOperator;
+			this.CompareValue = compareValue;
+		}
+
+		public FilterComparisionOperator ComparisionOperator { get; set; }
+
+		/// <summary>Whether the row passes this condition; the stand-in compares nothing, derived conditions decide.</summary>
+		public virtual bool MeetsCriteria(UltraGridRow row)
+		{
+			return true;
+		}
+
 		public UltraGridColumn Column { get; private set; }
 		public object CompareValue { get; set; }
 	}

@@ -35,6 +35,38 @@ namespace Infragistics.Win.UltraWinGrid
 		public event BeforeSelectChangeEventHandler BeforeSelectChange;
 		public event CellEventHandler ClickCellButton;
 		public event CellEventHandler AfterCellUpdate;
+		public event EventHandler<AfterCardCompressedStateChangedEventArgs> AfterCardCompressedStateChanged;
+		public event EventHandler<AfterColPosChangedEventArgs> AfterColPosChanged;
+		public event EventHandler<ColScrollRegionEventArgs> AfterColRegionScroll;
+		public event EventHandler<ColScrollRegionEventArgs> AfterColRegionSize;
+		public event EventHandler<AfterUltraGridPerformActionEventArgs> AfterPerformAction;
+		public event EventHandler<RowEventArgs> AfterRowCollapsed;
+		public event EventHandler<RowEventArgs> AfterRowExpanded;
+		public event EventHandler<AfterRowFilterChangedEventArgs> AfterRowFilterChanged;
+		public event EventHandler<RowScrollRegionEventArgs> AfterRowRegionScroll;
+		public event EventHandler<RowScrollRegionEventArgs> AfterRowRegionSize;
+		public event EventHandler<RowEventArgs> AfterRowResize;
+		public event EventHandler<BandEventArgs> AfterSortChange;
+		public event EventHandler<AfterSummaryDialogEventArgs> AfterSummaryDialog;
+		public event EventHandler<BeforeCardCompressedStateChangedEventArgs> BeforeCardCompressedStateChanged;
+		public event EventHandler<BeforeCellUpdateEventArgs> BeforeCellUpdate;
+		public event EventHandler<BeforeColumnChooserDisplayedEventArgs> BeforeColumnChooserDisplayed;
+		public event CancelEventHandler BeforeEnterEditMode;
+		public event CancelEventHandler BeforeRowDeactivate;
+		public event EventHandler<BeforeRowEditTemplateDisplayedEventArgs> BeforeRowEditTemplateDisplayed;
+		public event EventHandler<CancelableRowEventArgs> BeforeRowExpanded;
+		public event EventHandler<BeforeRowFilterChangedEventArgs> BeforeRowFilterChanged;
+		public event EventHandler<BeforeRowFilterDropDownPopulateEventArgs> BeforeRowFilterDropDownPopulate;
+		public event EventHandler<BeforeRowRegionScrollEventArgs> BeforeRowRegionScroll;
+		public event EventHandler<BeforeSortChangeEventArgs> BeforeSortChange;
+		public event EventHandler<InitializeGroupByRowEventArgs> InitializeGroupByRow;
+		public event EventHandler<CancelablePrintEventArgs> InitializePrint;
+		public event EventHandler<Infragistics.Win.UIElementEventArgs> MouseEnterElement;
+		public event EventHandler<Infragistics.Win.UIElementEventArgs> MouseLeaveElement;
+		public event EventHandler<Infragistics.Win.PropertyChangedEventArgs> PropertyChanged;
+		public event EventHandler<DoubleClickCellEventArgs> DoubleClickCell;
+		public event EventHandler<DoubleClickHeaderEventArgs> DoubleClickHeader;
+		public event EventHandler<DoubleClickRowEventArgs> DoubleClickRow;
 
 		internal void OnAfterCellUpdate(CellEventArgs e)
 		{
@@ -48,6 +80,7 @@ namespace Infragistics.Win.UltraWinGrid
 
 		public DefaultableBoolean UseFlatMode { get; set; }
 		public DefaultableBoolean UseOsThemes { get; set; }
+		public TextRenderingMode TextRenderingMode { get; set; }
 		public IUIElementDrawFilter DrawFilter { get; set; }
 
 		public Selected Selected
@@ -151,7 +184,10 @@ namespace Infragistics.Win.UltraWinGrid
 			set
 			{
 				this.dataSource = value;
-				this.Bind();
+				if (this.initializing)
+					this.bindPending = true;
+				else
+					this.Bind();
 			}
 		}
 
@@ -187,12 +223,23 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.list; }
 		}
 
+		private bool initializing;
+		private bool bindPending;
+
+		/// <summary>Until EndInit a DataSource set is kept and bound then (the designer sets it before the data source has its columns).</summary>
 		public void BeginInit()
 		{
+			this.initializing = true;
 		}
 
 		public void EndInit()
 		{
+			this.initializing = false;
+			if (this.bindPending)
+			{
+				this.bindPending = false;
+				this.Bind();
+			}
 		}
 
 		internal void OnError(ErrorEventArgs e)

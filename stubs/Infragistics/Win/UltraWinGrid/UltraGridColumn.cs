@@ -29,6 +29,15 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 		}
 
+		/// <summary>Like UltraGridColumn(key) with the designer's sort settings; the stand-in keeps only the key.</summary>
+		public UltraGridColumn(string key, int index, object valueList, int sortIndex, SortIndicator sortIndicator, bool hidden)
+			: this(key)
+		{
+		}
+
+		/// <summary>The designer's list of sub-objects whose resources it applies; the stand-in only keeps it.</summary>
+		public string ForceApplyResources { get; set; }
+
 		/// <summary>Made by the designer (kept when the grid binds) rather than for a field.</summary>
 		internal bool IsDesignerColumn { get; private set; }
 
@@ -41,6 +50,7 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		public ColumnStyle Style { get; set; }
+		public Infragistics.Win.UltraWinMaskedEdit.MaskMode MaskDisplayMode { get; set; }
 		public Nullable Nullable { get; set; }
 		public IValueList ValueList { get; set; }
 		public AutoCompleteMode AutoCompleteMode { get; set; }

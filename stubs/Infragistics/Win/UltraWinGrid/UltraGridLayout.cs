@@ -51,6 +51,7 @@ namespace Infragistics.Win.UltraWinGrid
 		public ScrollBounds ScrollBounds { get; set; }
 		public ScrollStyle ScrollStyle { get; set; }
 		public ViewStyleBand ViewStyleBand { get; set; }
+		public ViewStyle ViewStyle { get; set; }
 		public RowConnectorStyle RowConnectorStyle { get; set; }
 		public Infragistics.Win.UltraWinScrollBar.ScrollBarLook ScrollBarLook { get; set; } = new Infragistics.Win.UltraWinScrollBar.ScrollBarLook();
 		/// <summary>The rows of the grid this layout belongs to.</summary>

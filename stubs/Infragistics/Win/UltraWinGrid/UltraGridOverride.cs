@@ -38,6 +38,9 @@ namespace Infragistics.Win.UltraWinGrid
 		public AllowColSizing AllowColSizing { get; set; }
 		public AllowColMoving AllowColMoving { get; set; }
 		public SupportDataErrorInfo SupportDataErrorInfo { get; set; }
+		public Appearance RowSelectorHeaderAppearance { get; set; } = new Appearance();
+		public RowSelectorHeaderStyle RowSelectorHeaderStyle { get; set; }
+		public RowSelectorNumberStyle RowSelectorNumberStyle { get; set; }
 		public Appearance CardCaptionAppearance { get; set; } = new Appearance();
 		public Appearance SelectedCardCaptionAppearance { get; set; } = new Appearance();
 		public int CardSpacing { get; set; }

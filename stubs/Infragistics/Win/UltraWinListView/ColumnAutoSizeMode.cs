@@ -5,5 +5,6 @@ namespace Infragistics.Win.UltraWinListView
 	{
 		Default,
 		None,
+		AllItemsAndHeader,
 	}
 }

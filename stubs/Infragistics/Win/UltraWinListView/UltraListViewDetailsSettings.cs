@@ -21,6 +21,7 @@ namespace Infragistics.Win.UltraWinListView
 		public string NullText { get; set; } = string.Empty;
 		public SubItemTipStyle SubItemTipStyle { get; set; }
 		public ColumnAutoSizeMode ColumnAutoSizeMode { get; set; }
+		public AutoFitColumns AutoFitColumns { get; set; }
 		public ImageList ColumnHeaderImageList { get; set; }
 		public Size ColumnHeaderImageSize { get; set; } = new Size(16, 16);
 		public UIElementBorderStyle ColumnHeaderBorderStyle { get; set; }

@@ -37,6 +37,11 @@ namespace Infragistics.Win.UltraWinListView
 			this.items.Add(item);
 		}
 
+		public void Clear()
+		{
+			this.items.Clear();
+		}
+
 		public void AddRange(UltraListViewItem[] items)
 		{
 			foreach (UltraListViewItem item in items)

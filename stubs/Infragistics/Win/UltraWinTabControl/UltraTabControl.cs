@@ -8,6 +8,9 @@ namespace Infragistics.Win.UltraWinTabControl
 {
 	public class UltraTabControl : UltraTabControlBase, ISupportInitialize
 	{
+		public event EventHandler<ActiveTabChangedEventArgs> ActiveTabChanged;
+		public event EventHandler<SelectedTabChangedEventArgs> SelectedTabChanged;
+
 		private const int HeaderHeight = 22;
 		private UltraTab selectedTab;
 
@@ -39,6 +42,10 @@ namespace Infragistics.Win.UltraWinTabControl
 				this.selectedTab = value;
 				this.ShowSelectedPage();
 				this.Invalidate();
+				if (this.ActiveTabChanged != null)
+					this.ActiveTabChanged(this, new ActiveTabChangedEventArgs { Tab = value });
+				if (this.SelectedTabChanged != null)
+					this.SelectedTabChanged(this, new SelectedTabChangedEventArgs { Tab = value });
 			}
 		}
 

@@ -12,5 +12,6 @@ namespace Infragistics.Win.UltraWinTabControl
 		FlatThickBorder3D,
 		StateButtons,
 		ExplorerBarShowGroupHeaders,
+		Office2007TransperantOnGlass,
 	}
 }

@@ -7,5 +7,6 @@ namespace Infragistics.Win.UltraWinTree
 		None,
 		Dotted,
 		Solid,
+		RootOnly,
 	}
 }

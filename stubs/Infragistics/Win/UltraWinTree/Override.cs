@@ -23,6 +23,7 @@ namespace Infragistics.Win.UltraWinTree
 		public TipStyleNode TipStyleNode { get; set; }
 		public DefaultableBoolean Multiline { get; set; }
 		public int MaxLabelWidth { get; set; }
+		public CellClickAction CellClickAction { get; set; }
 
 		private Appearance activeNodeAppearance;
 
@@ -30,6 +31,28 @@ namespace Infragistics.Win.UltraWinTree
 		{
 			get { return this.activeNodeAppearance ?? (this.activeNodeAppearance = new Appearance()); }
 			set { this.activeNodeAppearance = value; }
+		}
+
+		private Appearance expandedNodeAppearance;
+		private Appearance hotTrackingNodeAppearance;
+		private Appearance selectedNodeAppearance;
+
+		public Appearance ExpandedNodeAppearance
+		{
+			get { return this.expandedNodeAppearance ?? (this.expandedNodeAppearance = new Appearance()); }
+			set { this.expandedNodeAppearance = value; }
+		}
+
+		public Appearance HotTrackingNodeAppearance
+		{
+			get { return this.hotTrackingNodeAppearance ?? (this.hotTrackingNodeAppearance = new Appearance()); }
+			set { this.hotTrackingNodeAppearance = value; }
+		}
+
+		public Appearance SelectedNodeAppearance
+		{
+			get { return this.selectedNodeAppearance ?? (this.selectedNodeAppearance = new Appearance()); }
+			set { this.selectedNodeAppearance = value; }
 		}
 
 		public Appearance NodeAppearance

@@ -22,6 +22,15 @@ namespace Infragistics.Win.UltraWinTree
 		}
 		public UltraTreeNode ParentNode { get; private set; }
 
+		private Override nodesOverride;
+
+		/// <summary>Settings for the nodes of this collection.</summary>
+		public Override Override
+		{
+			get { return this.nodesOverride ?? (this.nodesOverride = new Override()); }
+			set { this.nodesOverride = value; }
+		}
+
 		public int Count
 		{
 			get { return this.nodes.Count; }

@@ -25,6 +25,14 @@ namespace Infragistics.Win.UltraWinTree
 		public event EventHandler SelectionDragStart;
 		public event AfterNodeSelectEventHandler AfterSelect;
 		public event EventHandler<NodeEventArgs> AfterActivate;
+		/// <summary>Raised for a node whose CheckedState was set.</summary>
+		public event EventHandler<NodeEventArgs> AfterCheck;
+
+		internal void OnAfterCheck(UltraTreeNode node)
+		{
+			if (this.AfterCheck != null)
+				this.AfterCheck(this, new NodeEventArgs(node));
+		}
 
 		public UltraTree()
 		{
@@ -99,6 +107,8 @@ namespace Infragistics.Win.UltraWinTree
 		public IUIElementCreationFilter CreationFilter { get; set; }
 		public ViewStyle ViewStyle { get; set; }
 		public int Indent { get; set; }
+		public UltraTreeNodeCell ActiveCell { get; set; }
+		public UpdateMode UpdateMode { get; set; }
 
 		private UltraTreeColumnSettings columnSettings;
 
@@ -444,9 +454,10 @@ namespace Infragistics.Win.UltraWinTree
 				}
 				else
 				{
+					// The clicked node is active before its selection is announced, so AfterSelect handlers read it as ActiveNode.
+					this.ActiveNode = node;
 					if (this.ResolveSetting(node, o => o.SelectionType, SelectType.Default) != SelectType.None)
 						node.Selected = true;
-					this.ActiveNode = node;
 					this.dragNode = node;
 					this.dragStart = e.Location;
 				}

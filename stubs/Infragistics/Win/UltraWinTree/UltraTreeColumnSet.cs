@@ -20,6 +20,9 @@ namespace Infragistics.Win.UltraWinTree
 		public UltraTreeNodeColumnsCollection Columns { get; private set; }
 		public NodeLayoutLabelStyle LabelStyle { get; set; }
 		public NodeLayoutLabelPosition LabelPosition { get; set; }
+		public AllowCellEdit AllowCellEdit { get; set; }
+		public TipStyleCell TipStyleCell { get; set; }
+		public Appearance ActiveCellAppearance { get; } = new Appearance();
 
 		/// <summary>The tree the column set belongs to.</summary>
 		public UltraTree Control { get; internal set; }

@@ -20,6 +20,10 @@ namespace Infragistics.Win.UltraWinTree
 		public UIElementBorderStyle BorderStyleCell { get; set; }
 		public NodeLayoutLabelPosition LabelPosition { get; set; }
 		public AutoFitColumns AutoFitColumns { get; set; }
+		public AllowCellEdit AllowCellEdit { get; set; }
+		public TabNavigation TabNavigation { get; set; }
+		public TipStyleCell TipStyleCell { get; set; }
+		public Appearance ActiveCellAppearance { get; } = new Appearance();
 
 		public Appearance CellAppearance
 		{

@@ -21,10 +21,19 @@ namespace Infragistics.Win.UltraWinTree
 			this.Text = text;
 		}
 
-		public string Key { get; set; }
+		private string key;
+
+		/// <summary>The node's key; a node added without one has an empty key.</summary>
+		public string Key
+		{
+			get { return this.key ?? string.Empty; }
+			set { this.key = value; }
+		}
+
 		public string Text { get; set; }
 		public string ForceApplyResources { get; set; }
 		public object Tag { get; set; }
+		public AllowCellEdit AllowCellEdit { get; set; }
 		public bool Expanded { get; set; }
 		public Rectangle Bounds { get; internal set; }
 
@@ -62,6 +71,12 @@ namespace Infragistics.Win.UltraWinTree
 		}
 
 		internal TreeNodesCollection ParentCollection { get; set; }
+
+		/// <summary>The collection the node is in.</summary>
+		public TreeNodesCollection ParentNodesCollection
+		{
+			get { return this.ParentCollection; }
+		}
 
 		public TreeNodesCollection Nodes
 		{
@@ -151,7 +166,10 @@ namespace Infragistics.Win.UltraWinTree
 
 				UltraTree tree = this.Control;
 				if (tree != null)
+				{
+					tree.OnAfterCheck(this);
 					tree.OnAfterCheckSynchronizationComplete(affected);
+				}
 			}
 		}
 

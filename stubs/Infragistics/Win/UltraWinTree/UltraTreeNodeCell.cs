@@ -13,6 +13,7 @@ namespace Infragistics.Win.UltraWinTree
 
 		public UltraTreeNode Node { get; private set; }
 		public UltraTreeNodeColumn Column { get; private set; }
+		public AllowCellEdit AllowEdit { get; set; }
 
 		public object Value
 		{

@@ -47,6 +47,16 @@ namespace Infragistics.Win.UltraWinTree
 		public UIElementBorderStyle BorderStyleCell { get; set; }
 		public UIElementBorderStyle BorderStyleColumnHeader { get; set; }
 		public Size ColumnHeaderImageSize { get; set; }
+		public AllowCellEdit AllowCellEdit { get; set; }
+		public TipStyleCell TipStyleCell { get; set; }
+		public int MaxLength { get; set; }
+		public Appearance ActiveCellAppearance { get; } = new Appearance();
+
+		/// <summary>The column's position in its column set, or -1.</summary>
+		public int Index
+		{
+			get { return this.ColumnSet != null ? this.ColumnSet.Columns.IndexOf(this) : -1; }
+		}
 
 		/// <summary>The column set the column was added to.</summary>
 		public UltraTreeColumnSet ColumnSet { get; internal set; }

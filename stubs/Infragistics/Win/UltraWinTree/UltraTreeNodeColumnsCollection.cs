@@ -47,6 +47,11 @@ namespace Infragistics.Win.UltraWinTree
 			this.columns.Clear();
 		}
 
+		public int IndexOf(UltraTreeNodeColumn column)
+		{
+			return this.columns.IndexOf(column);
+		}
+
 		public IEnumerator<UltraTreeNodeColumn> GetEnumerator()
 		{
 			return this.columns.GetEnumerator();

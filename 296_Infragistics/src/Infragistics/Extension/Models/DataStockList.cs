@@ -7,5 +7,7 @@ namespace Infragistics.Extension.Models
     /// </summary>
     public class DataStockList : List<DataStockPoint>
     {
+        /// <summary>The company whose stock the points are, shown as a chart's title.</summary>
+        public string CompanyName { get; set; }
     }
 }

@@ -12,6 +12,9 @@ using DialogResult = System.Windows.Forms.DialogResult;
 
 namespace Infragistics.Win.UltraWinSpreadsheet.Dialogs
 {
+	// The control library also names a PropertyChangedEventArgs; these dialogs use the framework one.
+	using PropertyChangedEventArgs = System.ComponentModel.PropertyChangedEventArgs;
+
     internal partial class SortDialog : Form
     {
         #region Members

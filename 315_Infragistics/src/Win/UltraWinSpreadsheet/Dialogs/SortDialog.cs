@@ -10,6 +10,9 @@ using WorksheetSortType = Infragistics.Documents.Excel.WorksheetSortType;
 
 namespace Infragistics.Win.UltraWinSpreadsheet.Dialogs
 {
+	// The control library also names a PropertyChangedEventArgs; these dialogs use the framework one.
+	using PropertyChangedEventArgs = System.ComponentModel.PropertyChangedEventArgs;
+
     /// <summary>
     /// One sort level in the sort dialog: column or row, sort type, then either an order combo or
     /// the colour/icon/custom-list control. It edits the given SortConditionWrapper and mirrors its

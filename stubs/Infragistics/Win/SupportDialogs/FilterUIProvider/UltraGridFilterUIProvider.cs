@@ -6,6 +6,9 @@ namespace Infragistics.Win.SupportDialogs.FilterUIProvider
 {
 	public class UltraGridFilterUIProvider : Component, IFilterUIProvider
 	{
+		public event System.EventHandler<AfterMenuPopulateEventArgs> AfterMenuPopulate;
+		public event System.EventHandler<ButtonToolClickEventArgs> ButtonToolClick;
+
 		public UltraGridFilterUIProvider()
 		{
 		}

@@ -1,0 +1,82 @@
+Option Strict On
+Option Explicit On
+
+Namespace My.Resources
+
+    '''<summary>
+    '''  A strongly-typed resource class, for looking up localized strings, etc.
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "4.0.0.0"),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(),  _
+     Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
+    Friend Module SamplesBrowser
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Private resourceCulture As Global.System.Globalization.CultureInfo
+
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("Infragistics.Samples.Resources.SamplesBrowser.SamplesBrowser", GetType(SamplesBrowser).Assembly)
+                    resourceMan = temp
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Friend Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set
+                resourceCulture = value
+            End Set
+        End Property
+
+        Friend ReadOnly Property Controls() As String
+            Get
+                Return ResourceManager.GetString("Controls", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DisplayText() As String
+            Get
+                Return ResourceManager.GetString("DisplayText", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property FeatureCategories() As String
+            Get
+                Return ResourceManager.GetString("FeatureCategories", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property SampleDescription() As String
+            Get
+                Return ResourceManager.GetString("SampleDescription", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property SampleName() As String
+            Get
+                Return ResourceManager.GetString("SampleName", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VersionCreated() As String
+            Get
+                Return ResourceManager.GetString("VersionCreated", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VersionUpdated() As String
+            Get
+                Return ResourceManager.GetString("VersionUpdated", resourceCulture)
+            End Get
+        End Property
+    End Module
+End Namespace

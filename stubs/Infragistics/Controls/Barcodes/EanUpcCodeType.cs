@@ -1,0 +1,8 @@
+// Stand-in for the vendor control library (not its code): the kinds of EAN/UPC barcode.
+namespace Infragistics.Controls.Barcodes
+{
+    public enum EanUpcCodeType
+    {
+        UpcA
+    }
+}

@@ -1,0 +1,11 @@
+// Stand-in for the vendor control library (not its code): a gauge of a gauge control, drawn with its brush elements.
+namespace Infragistics.UltraGauge.Resources
+{
+	public abstract class Gauge : GaugeComponent
+	{
+		public BrushElementCollection BrushElements { get; } = new BrushElementCollection();
+		public StrokeElement StrokeElement { get; set; } = new StrokeElement();
+		public double CornerExtent { get; set; }
+		public Margin Margin { get; set; }
+	}
+}

@@ -1,0 +1,9 @@
+// Stand-in for the vendor control library (not its code): the directions of a gradient fill.
+namespace Infragistics.UltraGauge.Resources
+{
+	public enum Gradient
+	{
+		None,
+		Vertical
+	}
+}

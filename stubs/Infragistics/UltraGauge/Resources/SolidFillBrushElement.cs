@@ -1,0 +1,10 @@
+// Stand-in for the vendor control library (not its code): a fill of one color.
+using System.Drawing;
+
+namespace Infragistics.UltraGauge.Resources
+{
+	public class SolidFillBrushElement : BrushElement
+	{
+		public Color Color { get; set; }
+	}
+}

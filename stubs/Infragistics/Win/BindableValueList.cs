@@ -1,0 +1,42 @@
+// Stand-in for the vendor control library (not its code): the value list of a combo editor, whose items can be checked.
+using System;
+using System.Windows.Forms;
+
+namespace Infragistics.Win
+{
+	/// <summary>Holds the combo's own items; a change of an item's CheckState raises CheckStateChanged.</summary>
+	public class BindableValueList : ICheckedItemList
+	{
+		internal BindableValueList(ValueListItemsCollection items)
+		{
+			this.ValueListItems = items;
+		}
+
+		public event EventHandler<EditorCheckedListSettings.CheckStateChangedEventArgs> CheckStateChanged;
+
+		public ValueListItemsCollection ValueListItems { get; private set; }
+
+		/// <summary>The first item with the data value, or null.</summary>
+		public ValueListItem FindByDataValue(object dataValue)
+		{
+			foreach (ValueListItem item in this.ValueListItems)
+				if (object.Equals(item.DataValue, dataValue))
+					return item;
+			return null;
+		}
+
+		/// <summary>Gives every item the check state.</summary>
+		public void SetCheckState(CheckState checkState)
+		{
+			foreach (ValueListItem item in this.ValueListItems)
+				item.CheckState = checkState;
+		}
+
+		internal void OnCheckStateChanged(ValueListItem item)
+		{
+			EventHandler<EditorCheckedListSettings.CheckStateChangedEventArgs> handler = this.CheckStateChanged;
+			if (handler != null)
+				handler(this, new EditorCheckedListSettings.CheckStateChangedEventArgs(item));
+		}
+	}
+}

@@ -1,0 +1,18 @@
+// Stand-in for the vendor control library (not its code): a group of conditions joined by one operator.
+using System;
+using System.Collections.Generic;
+
+namespace Infragistics.Win
+{
+	public class ConditionGroup : ICondition
+	{
+		private readonly List<ICondition> conditions = new List<ICondition>();
+
+		public void Add(ICondition condition)
+		{
+			this.conditions.Add(condition);
+		}
+
+		public LogicalOperator CombineOperator { get; set; }
+	}
+}

@@ -1,0 +1,12 @@
+// Stand-in for the vendor control library (not its code): one ring of a doughnut chart, keeping its data source and settings.
+namespace Infragistics.Win.DataVisualization
+{
+    public class RingSeries
+    {
+        public object DataSource { get; set; }
+        public string LabelMemberPath { get; set; }
+        public string ValueMemberPath { get; set; }
+        public LabelsPosition LabelsPosition { get; set; }
+        public bool ShowDefaultTooltip { get; set; }
+    }
+}

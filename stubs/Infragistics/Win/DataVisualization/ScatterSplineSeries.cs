@@ -1,0 +1,7 @@
+// Stand-in for the vendor control library (not its code): a series drawn as X/Y value pairs joined by a smooth curve.
+namespace Infragistics.Win.DataVisualization
+{
+    public class ScatterSplineSeries : ScatterBase
+    {
+    }
+}

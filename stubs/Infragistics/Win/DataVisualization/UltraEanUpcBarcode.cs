@@ -1,0 +1,10 @@
+// Stand-in for the vendor control library (not its code): the EAN/UPC barcode control.
+using Infragistics.Controls.Barcodes;
+
+namespace Infragistics.Win.DataVisualization
+{
+    public class UltraEanUpcBarcode : BarcodeBase
+    {
+        public EanUpcCodeType CodeType { get; set; }
+    }
+}

@@ -1,0 +1,14 @@
+// Stand-in for the vendor control library (not its code): an editor showing formatted text.
+using System;
+
+namespace Infragistics.Win.FormattedLinkLabel
+{
+	public class UltraFormattedTextEditor : System.Windows.Forms.Label
+	{
+		public object Value
+		{
+			get { return this.Text; }
+			set { this.Text = value == null ? string.Empty : value.ToString(); }
+		}
+	}
+}

@@ -1,0 +1,10 @@
+// Stand-in for the vendor control library (not its code): a condition that a value meets or not.
+using System;
+
+namespace Infragistics.Win
+{
+	public interface ICondition
+	{
+
+	}
+}

@@ -1,0 +1,11 @@
+// Stand-in for the vendor control library (not its code): what a tooltip shows.
+using System;
+
+namespace Infragistics.Win
+{
+	public class ToolTipInfo
+	{
+		public string ToolTipText { get; set; }
+		public string ToolTipTitle { get; set; }
+	}
+}

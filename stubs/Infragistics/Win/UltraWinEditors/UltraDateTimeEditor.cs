@@ -1,0 +1,35 @@
+// Stand-in for the vendor control library (not its code): a date editor with a drop-down calendar (a date-time picker).
+using System;
+using System.ComponentModel;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinEditors
+{
+	/// <summary>Value is the picker's date (a date-time); setting a new one raises ValueChanged.</summary>
+	public class UltraDateTimeEditor : DateTimePicker, ISupportInitialize
+	{
+		public new object Value
+		{
+			get { return base.Value; }
+			set { base.Value = Convert.ToDateTime(value); }
+		}
+
+		public DateTime DateTime
+		{
+			get { return base.Value; }
+			set { base.Value = value; }
+		}
+
+		public Infragistics.Win.UltraWinMaskedEdit.MaskMode MaskDisplayMode { get; set; }
+		public ButtonDisplayStyle SpinButtonDisplayStyle { get; set; }
+		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
+
+		void ISupportInitialize.BeginInit()
+		{
+		}
+
+		void ISupportInitialize.EndInit()
+		{
+		}
+	}
+}

@@ -1,0 +1,19 @@
+// Stand-in for the vendor control library (not its code): a number editor with a calculator drop-down (a plain combo box).
+using System.ComponentModel;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
+{
+	public class UltraCalculatorDropDown : ComboBox, ISupportInitialize
+	{
+		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
+
+		void ISupportInitialize.BeginInit()
+		{
+		}
+
+		void ISupportInitialize.EndInit()
+		{
+		}
+	}
+}

@@ -1,0 +1,11 @@
+// Stand-in for the vendor control library (not its code): a control that shows gauges.
+using System.Windows.Forms;
+using Infragistics.UltraGauge.Resources;
+
+namespace Infragistics.Win.UltraWinGauge
+{
+	public class UltraGauge : Control
+	{
+		public GaugeCollection Gauges { get; } = new GaugeCollection();
+	}
+}

@@ -1,0 +1,10 @@
+// Stand-in for the vendor control library (not its code): a scrolling region of the rows of a grid.
+using System;
+
+namespace Infragistics.Win.UltraWinGrid
+{
+	public class RowScrollRegion
+	{
+
+	}
+}

@@ -1,0 +1,7 @@
+// Stand-in for the vendor control library (not its code): the base of the intervals a timeline view shows in its headers.
+namespace Infragistics.Win.UltraWinSchedule
+{
+	public abstract class DateTimeInterval
+	{
+	}
+}

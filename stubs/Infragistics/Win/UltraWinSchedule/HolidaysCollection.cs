@@ -1,0 +1,13 @@
+// Stand-in for the vendor control library (not its code): the holidays of a calendar.
+namespace Infragistics.Win.UltraWinSchedule
+{
+	public class HolidaysCollection : System.Collections.ObjectModel.Collection<Holiday>
+	{
+		public Holiday Add(System.DateTime date, string name)
+		{
+			Holiday holiday = new Holiday(date, name);
+			this.Add(holiday);
+			return holiday;
+		}
+	}
+}

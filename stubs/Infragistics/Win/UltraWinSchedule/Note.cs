@@ -1,0 +1,18 @@
+// Stand-in for the vendor control library (not its code): a note on a date of a calendar.
+using System;
+
+namespace Infragistics.Win.UltraWinSchedule
+{
+	public class Note
+	{
+		public Note(DateTime date, string description)
+		{
+			this.Date = date;
+			this.Description = description;
+		}
+
+		public DateTime Date { get; set; }
+		public string Description { get; set; }
+		public Owner Owner { get; set; }
+	}
+}

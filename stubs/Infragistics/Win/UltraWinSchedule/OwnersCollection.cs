@@ -1,0 +1,37 @@
+// Stand-in for the vendor control library (not its code): the owners of a calendar, besides its unassigned owner.
+using System.Collections.ObjectModel;
+
+namespace Infragistics.Win.UltraWinSchedule
+{
+	public class OwnersCollection : Collection<Owner>
+	{
+		/// <summary>The owner of the appointments that name no owner (key "").</summary>
+		public Owner UnassignedOwner { get; } = new Owner(string.Empty, "Unassigned");
+
+		public Owner Add(string key)
+		{
+			return this.Add(key, key);
+		}
+
+		public Owner Add(string key, string name)
+		{
+			Owner owner = new Owner(key, name);
+			this.Add(owner);
+			return owner;
+		}
+
+		/// <summary>The owner with the key ("" gives the unassigned owner), null if none.</summary>
+		public Owner this[string key]
+		{
+			get
+			{
+				if (string.IsNullOrEmpty(key))
+					return this.UnassignedOwner;
+				foreach (Owner owner in this)
+					if (owner.Key == key)
+						return owner;
+				return null;
+			}
+		}
+	}
+}

@@ -1,0 +1,28 @@
+// Stand-in for the vendor control library (not its code): the base of the schedule controls (their calendar and look).
+using System.ComponentModel;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinSchedule
+{
+	public abstract class UltraScheduleControlBase : Control, ISupportInitialize
+	{
+		private UltraCalendarInfo calendarInfo;
+
+		/// <summary>The calendar shown; a control given none makes its own.</summary>
+		public UltraCalendarInfo CalendarInfo
+		{
+			get { return this.calendarInfo ?? (this.calendarInfo = new UltraCalendarInfo()); }
+			set { this.calendarInfo = value; }
+		}
+
+		public UltraCalendarLook CalendarLook { get; set; }
+
+		public void BeginInit()
+		{
+		}
+
+		public void EndInit()
+		{
+		}
+	}
+}

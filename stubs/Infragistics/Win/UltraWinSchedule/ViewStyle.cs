@@ -1,0 +1,9 @@
+// Stand-in for the vendor control library (not its code): the overall look of the schedule controls.
+namespace Infragistics.Win.UltraWinSchedule
+{
+	public enum ViewStyle
+	{
+		Default,
+		Office2010
+	}
+}

@@ -1,0 +1,8 @@
+// Stand-in for the vendor control library (not its code): whether the Tab key moves between the tree's cells or to the next control.
+namespace Infragistics.Win.UltraWinTree
+{
+	public enum TabNavigation
+	{
+		Default
+	}
+}

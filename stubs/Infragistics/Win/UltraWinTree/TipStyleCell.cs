@@ -1,0 +1,8 @@
+// Stand-in for the vendor control library (not its code): whether a tip shows a tree cell's full text.
+namespace Infragistics.Win.UltraWinTree
+{
+	public enum TipStyleCell
+	{
+		Default
+	}
+}

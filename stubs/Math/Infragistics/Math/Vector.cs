@@ -1,0 +1,26 @@
+// Stand-in for the vendor control library (not its code): a vector of doubles that the statistics in Compute read.
+namespace Infragistics.Math
+{
+    public class Vector
+    {
+        private readonly double[] elements;
+
+        public Vector(int length)
+        {
+            this.elements = new double[length];
+        }
+
+        public double this[int index]
+        {
+            get { return this.elements[index]; }
+            set { this.elements[index] = value; }
+        }
+
+        public int Length { get { return this.elements.Length; } }
+
+        internal double[] ToArray()
+        {
+            return (double[])this.elements.Clone();
+        }
+    }
+}

@@ -1,0 +1,81 @@
+Imports Editors_in_columnsVB
+Imports Infragistics.Win
+Imports Infragistics.Win.UltraWinEditors
+Imports Infragistics.Win.UltraWinGrid
+Imports Xunit
+
+Public Class Form1Tests
+
+    Private Shared Function Find(Of T As Control)(form As Form, name As String) As T
+        Return DirectCast(form.Controls.Find(name, True).Single(), T)
+    End Function
+
+    <Fact>
+    Public Sub Load_BindsTheTableAndGivesEachColumnItsEditor()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
+            Assert.Same(form.TypesTable, grid.DataSource)
+            Dim columns = grid.DisplayLayout.Bands(0).Columns
+            Assert.Same(Find(Of UltraNumericEditor)(form, "ultraNumericEditor1"), columns(0).EditorComponent)
+            Assert.Same(Find(Of UltraComboEditor)(form, "ultraComboEditor1"), columns(4).EditorComponent)
+            Assert.IsType(Of Infragistics.Win.UltraWinProgressBar.UltraProgressBar)(columns(8).EditorComponent)
+            Dim options = Find(Of UltraOptionSet)(form, "ultraOptionSet1")
+            Assert.Equal(New Object() {True, False}, options.Items.Cast(Of ValueListItem)().Select(Function(i) i.DataValue).ToArray())
+            Assert.Equal(3, Find(Of UltraComboEditor)(form, "ultraComboEditor1").Items.Count)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DisplayStyleCombo_AppliesTheStyleToTheEditors()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            ' Load selects OfficeXP.
+            Assert.Equal(EmbeddableElementDisplayStyle.OfficeXP, Find(Of UltraTextEditor)(form, "ultraTextEditor1").DisplayStyle)
+            Find(Of ComboBox)(form, "cboDisplayStyle").SelectedItem = EmbeddableElementDisplayStyle.Office2000
+            Assert.Equal(EmbeddableElementDisplayStyle.Office2000, Find(Of UltraDateTimeEditor)(form, "ultraDateTimeEditor1").DisplayStyle)
+            Assert.Equal(EmbeddableElementDisplayStyle.Office2000, Find(Of UltraNumericEditor)(form, "ultraNumericEditor1").DisplayStyle)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PreventTyping_SwitchesTheDateColumnToDropDownListAndBack()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim check = Find(Of UltraCheckEditor)(form, "UltraCheckEditor_PreventTyping")
+            Dim column = Find(Of UltraGrid)(form, "ultraGrid1").DisplayLayout.Bands(0).Columns("DatePicker")
+            check.Checked = True
+            Assert.Equal(ColumnStyle.DropDownList, column.Style)
+            check.Checked = False
+            Assert.Equal(ColumnStyle.Default, column.Style)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SupportThemes_TogglesWithoutTouchingControlsOutsideTheFormsOwnList()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim text = Find(Of UltraTextEditor)(form, "ultraTextEditor1")
+            Find(Of CheckBox)(form, "chkSupportThemes").Checked = True
+            ' Only the form's direct children are visited, and that is the split container.
+            Assert.Equal(DefaultableBoolean.Default, text.UseOsThemes)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+End Class
