@@ -130,7 +130,7 @@ namespace ChartSamplesExplorerCS
             //
             // SamplesExplorerMain
             //
-            this.ClientSize = new Size(1000, 700);
+            this.ClientSize = new Size(1240, 860);
             this.Controls.Add(this.windowDockingArea1);
             this.Controls.Add(this.toolbarsDockAreaTop);
             this.IsMdiContainer = true;

@@ -45,7 +45,8 @@ Public Class DifferentEditAndRenderForm
         Dim table As New DataTable()
         table.Columns.Add("Name", GetType(String))
         table.Columns("Name").Caption = My.Resources.Name
-        table.Columns.Add("Grades", GetType(List(Of Grades)))
+        ' An Object column, so that the grid shows the grades list in one cell rather than as a child band.
+        table.Columns.Add("Grades", GetType(Object))
         table.Columns("Grades").Caption = My.Resources.Grades
         table.Rows.Add(New Object() {"Matt", NewGrades(3.2, 3.5, 3.9)})
         table.Rows.Add(New Object() {"Mike", NewGrades(2.8, 3.1, 3.0)})

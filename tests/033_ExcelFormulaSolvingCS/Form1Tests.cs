@@ -53,6 +53,7 @@ namespace Excel_Formula_Solving_CS.Tests
         public void CellReferenceModeCombo_OffersTheFormulasOfThatMode()
         {
             UltraComboEditor formulas = this.Find<UltraComboEditor>("cmbFormula");
+            formulas.SelectedIndex = 0;
             this.Find<UltraComboEditor>("cmbCellReferenceMode").SelectedIndex = 0;
             Assert.StartsWith("=SUM(R[-1]C[0]", formulas.Items[0].DisplayText);
             Assert.Null(formulas.Value);

@@ -43,7 +43,9 @@ Public Class SampleFormTests
             Assert.Equal(points.CompanyName, form.Price.Title)
             Assert.Same(points, form.Price.Series(0).DataSource)
             Assert.Equal("Volume", DirectCast(form.Volume.Series(0), ColumnSeries).ValueMemberPath)
-            Assert.Contains(form.Price, form.Controls.Find("PanelCenter", True).Single().Controls.Cast(Of Control)().SelectMany(Function(c) c.Controls.Cast(Of Control)()))
+            Dim center = form.Controls.Find("PanelCenter", True).Single()
+            Assert.True(center.Contains(form.Price))
+            Assert.True(center.Contains(form.Volume))
         End Using
     End Sub
 

@@ -55,10 +55,10 @@ Public Class SamplesFormTests
                 {"chkShowSwapButton", Function() info.ShowSwapButton}}
             For Each pair In pairs
                 Dim check = Find(Of UltraCheckEditor)(form, pair.Key)
-                check.Checked = True
-                Assert.Equal(DefaultableBoolean.[True], pair.Value())
-                check.Checked = False
-                Assert.Equal(DefaultableBoolean.[False], pair.Value())
+                For i = 1 To 2
+                    check.Checked = Not check.Checked
+                    Assert.Equal(If(check.Checked, DefaultableBoolean.[True], DefaultableBoolean.[False]), pair.Value.Invoke())
+                Next
             Next
         Finally
             form.Close()

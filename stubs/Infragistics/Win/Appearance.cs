@@ -21,6 +21,18 @@ namespace Infragistics.Win
         }
 
         public string Key { get; set; }
+
+        /// <summary>Clears the colours set on this appearance.</summary>
+        public void Reset()
+        {
+            this.BackColor = Color.Empty;
+            this.BackColor2 = Color.Empty;
+            this.ForeColor = Color.Empty;
+            this.BorderColor = Color.Empty;
+        }
+
+        /// <summary>The designer's list of sub-objects whose resources it applies; the stand-in only keeps it.</summary>
+        public string ForceApplyResources { get; set; }
         public short AlphaLevel { get; set; }
         public Alpha BackColorAlpha { get; set; }
         public Alpha ForegroundAlpha { get; set; }
@@ -31,9 +43,7 @@ namespace Infragistics.Win
         public System.Windows.Forms.Cursor Cursor { get; set; }
         public ImageBackgroundOrigin ImageBackgroundOrigin { get; set; }
         public Color BorderColor3DBase { get; set; }
-        public Color BackColor { get; set; }
         public Color BackColorDisabled { get; set; }
-        public Color BorderColor { get; set; }
         public Alpha BorderAlpha { get; set; }
         private object image;
         private Image imageBackground;
@@ -52,10 +62,6 @@ namespace Infragistics.Win
             set { this.imageBackground = value; AnimatedImageManager.Animate(value); }
         }
         public Image ImageBackgroundDisabled { get; set; }
-        public Color BackColor2 { get; set; }
-        public GradientStyle BackGradientStyle { get; set; }
-        public Color ForeColor { get; set; }
-        public HAlign TextHAlign { get; set; }
         public VAlign TextVAlign { get; set; }
         public string TextVAlignAsString { get; set; }
         public FontData FontData { get; } = new FontData();

@@ -5,5 +5,7 @@ namespace Infragistics.Win
 	{
 		Suggest,
 		SuggestAppend,
+		Default,
+		Append,
 	}
 }

@@ -5,6 +5,7 @@ namespace Infragistics.Win
 	{
 		Default,
 		None,
-		Cross
+		Cross,
+		LargeConfetti
 	}
 }

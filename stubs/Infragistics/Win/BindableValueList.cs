@@ -16,6 +16,12 @@ namespace Infragistics.Win
 
 		public ValueListItemsCollection ValueListItems { get; private set; }
 
+		/// <summary>A value list given where a bindable one is asked for: the same items.</summary>
+		public static implicit operator BindableValueList(ValueList list)
+		{
+			return list == null ? null : new BindableValueList(list.ValueListItems);
+		}
+
 		/// <summary>The first item with the data value, or null.</summary>
 		public ValueListItem FindByDataValue(object dataValue)
 		{

@@ -11,6 +11,7 @@ namespace Infragistics.Win
 		BeforeDrawImage = 8,
 		BeforeDrawFocus = 16,
 		AfterDrawFocus = 32,
-		AfterDrawElement = 64
+		AfterDrawElement = 64,
+		BeforeDrawForeground = 128
 	}
 }

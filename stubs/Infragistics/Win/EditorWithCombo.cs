@@ -9,6 +9,12 @@ namespace Infragistics.Win
 		{
 		}
 
+		/// <summary>The stand-in editor's own list never drops down.</summary>
+		public bool IsDroppedDown
+		{
+			get { return false; }
+		}
+
 		protected virtual void OnTextBoxMouseWheel(MouseEventArgs e)
 		{
 		}

@@ -8,5 +8,6 @@ namespace Infragistics.Win
 		Standard,
 		Office2000,
 		OfficeXP,
+		Office2010,
 	}
 }

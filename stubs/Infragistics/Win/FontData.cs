@@ -12,6 +12,7 @@ namespace Infragistics.Win
 		public DefaultableBoolean Bold { get; set; }
 		public DefaultableBoolean Italic { get; set; }
 		public DefaultableBoolean Underline { get; set; }
+		public DefaultableBoolean Strikeout { get; set; }
 
 		/// <summary>Whether the font has this font data applied to the base font (name, size, bold).</summary>
 		public bool IsSameFont(System.Drawing.Font baseFont, System.Drawing.Font font)

@@ -11,6 +11,16 @@ namespace Infragistics.Win
 			this.CompareValue = compareValue;
 		}
 
+		public OperatorCondition(ConditionOperator conditionOperator, object compareValue, bool caseSensitive, Type dataType)
+			: this(conditionOperator, compareValue)
+		{
+			this.CaseSensitive = caseSensitive;
+			this.DataType = dataType;
+		}
+
+		public bool CaseSensitive { get; set; }
+		public Type DataType { get; set; }
+
 		public ConditionOperator ConditionOperator { get; set; }
 		public object CompareValue { get; set; }
 	}

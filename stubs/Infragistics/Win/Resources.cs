@@ -1,10 +1,10 @@
-// Stand-in for the vendor control library (not its code): the library's resources; its images are blank placeholders.
+// Stand-in for the vendor control library (not its code): the library's own resources, used inside the library; its images are blank placeholders.
 using System.Collections.Generic;
 using System.Drawing;
 
 namespace Infragistics.Win
 {
-	public class Resources
+	internal class Resources
 	{
 		private static readonly Dictionary<string, Size> imageSizes = new Dictionary<string, Size>
 		{

@@ -11,5 +11,9 @@ namespace Infragistics.Win
         XPThemedHeader,
         Windows7Header,
         Popup,
+        PopupBorderless,
+        WindowsVistaButton,
+        VisualStudio2005Toolbox,
+        Office2010Button,
     }
 }

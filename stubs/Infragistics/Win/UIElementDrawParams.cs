@@ -25,8 +25,12 @@ namespace Infragistics.Win
 		public static GlyphInfoBase StandardRadioButtonGlyphInfo { get; } = new BuiltInGlyphInfo("StandardRadioButton");
 		public static GlyphInfoBase Office2007CheckBoxGlyphInfo { get; } = new BuiltInGlyphInfo("Office2007CheckBox");
 		public static GlyphInfoBase Office2007RadioButtonGlyphInfo { get; } = new BuiltInGlyphInfo("Office2007RadioButton");
+		public static GlyphInfoBase Office2010CheckBoxGlyphInfo { get; } = new BuiltInGlyphInfo("Office2010CheckBox");
+		public static GlyphInfoBase Office2010RadioButtonGlyphInfo { get; } = new BuiltInGlyphInfo("Office2010RadioButton");
 
 		public System.Drawing.Graphics Graphics { get; set; }
+		/// <summary>The element being drawn.</summary>
+		public UIElement Element { get; set; }
 		public System.Drawing.Rectangle ElementDrawingRect { get; set; }
 		public AppearanceData AppearanceData;
 

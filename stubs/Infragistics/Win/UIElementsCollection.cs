@@ -23,6 +23,11 @@ namespace Infragistics.Win
 			this.elements.Add(element);
 		}
 
+		public void Remove(UIElement element)
+		{
+			this.elements.Remove(element);
+		}
+
 		public void Clear()
 		{
 			this.elements.Clear();

@@ -14,7 +14,14 @@ namespace Infragistics.Win
 			this.Key = key;
 		}
 
+		/// <summary>A list keyed by a number (as text).</summary>
+		public ValueList(int key) : this(key.ToString())
+		{
+		}
+
 		public string Key { get; set; }
+		public Appearance AutoSuggestHighlightAppearance { get; } = new Appearance();
+		public Appearance AutoSuggestHighlightSelectedAppearance { get; } = new Appearance();
 
 		public ValueListItemsCollection ValueListItems
 		{

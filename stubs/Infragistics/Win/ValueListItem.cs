@@ -18,6 +18,12 @@ namespace Infragistics.Win
 		public object DataValue { get; set; }
 		public string DisplayText { get; set; }
 		public string ForceApplyResources { get; set; }
+
+		/// <summary>The item's display text.</summary>
+		public override string ToString()
+		{
+			return this.DisplayText;
+		}
 		private System.Windows.Forms.CheckState checkState;
 
 		/// <summary>The collection the item was added to last.</summary>

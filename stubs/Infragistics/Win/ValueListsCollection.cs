@@ -16,6 +16,15 @@ namespace Infragistics.Win
 			}
 		}
 
+		/// <summary>Whether a value list with the key is in the collection.</summary>
+		public bool Exists(string key)
+		{
+			foreach (ValueList list in this)
+				if (list.Key == key)
+					return true;
+			return false;
+		}
+
 		public ValueList Add(string key)
 		{
 			ValueList list = new ValueList(key);

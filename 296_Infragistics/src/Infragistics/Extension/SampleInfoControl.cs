@@ -233,13 +233,13 @@ namespace Infragistics.Extension
                 // two sources the click handler accepts.
                 bool isEnabled = !string.IsNullOrEmpty(this.SampleCodeCSharp) || !string.IsNullOrEmpty(this.CodeViewerFilePathCS);
                 this.btnCSCode.Enabled = isEnabled;
-                this.ToolTip.SetToolTip(this.btnCSCode, isEnabled ? Resources.CS_CodeViewer_Open : Resources.CS_CodeViewer_Unavailable);
+                this.ToolTip.SetToolTip(this.btnCSCode, isEnabled ? Properties.Resources.CS_CodeViewer_Open : Properties.Resources.CS_CodeViewer_Unavailable);
             }
             else if (propertyName == "SampleCodeVBasic" || propertyName == "CodeViewerFilePathVB")
             {
                 bool isEnabled = !string.IsNullOrEmpty(this.SampleCodeVBasic) || !string.IsNullOrEmpty(this.CodeViewerFilePathVB);
                 this.btnVBCode.Enabled = isEnabled;
-                this.ToolTip.SetToolTip(this.btnVBCode, isEnabled ? Resources.VB_CodeViewer_Open : Resources.VB_CodeViewer_Unavilable);
+                this.ToolTip.SetToolTip(this.btnVBCode, isEnabled ? Properties.Resources.VB_CodeViewer_Open : Properties.Resources.VB_CodeViewer_Unavilable);
             }
         }
 

@@ -12,11 +12,57 @@ namespace Infragistics.Documents.Excel
 			get { return this.worksheets; }
 		}
 
-		/// <summary>No workbook reader is wired to this stand-in yet.</summary>
+		/// <summary>Reads the workbook file (see Load(Stream)).</summary>
 		public static Workbook Load(string fileName)
 		{
-			throw new NotSupportedException("Loading workbook files is not available in this build: " + fileName);
+			using (System.IO.FileStream stream = System.IO.File.OpenRead(fileName))
+				return Load(stream);
 		}
+
+		/// <summary>ClosedXML reads an Office Open XML workbook: its worksheets with their cell values, and their tables (name, range, columns, style).</summary>
+		public static Workbook Load(System.IO.Stream stream)
+		{
+			Workbook workbook = new Workbook(WorkbookFormat.Excel2007);
+			using (ClosedXML.Excel.XLWorkbook xl = new ClosedXML.Excel.XLWorkbook(stream))
+			{
+				foreach (ClosedXML.Excel.IXLWorksheet sheet in xl.Worksheets)
+				{
+					Worksheet worksheet = workbook.Worksheets.Add(sheet.Name);
+					foreach (ClosedXML.Excel.IXLCell cell in sheet.CellsUsed())
+						worksheet.Rows[cell.Address.RowNumber - 1].Cells[cell.Address.ColumnNumber - 1].Value = FromCellValue(cell.Value);
+					foreach (ClosedXML.Excel.IXLTable xlTable in sheet.Tables)
+					{
+						WorksheetTable table = new WorksheetTable { Worksheet = worksheet, Name = xlTable.Name };
+						table.Style = workbook.StandardTableStyles[xlTable.Theme.Name];
+						ClosedXML.Excel.IXLRangeAddress address = xlTable.RangeAddress;
+						int firstRow = address.FirstAddress.RowNumber - 1, firstColumn = address.FirstAddress.ColumnNumber - 1;
+						int lastRow = address.LastAddress.RowNumber - 1, lastColumn = address.LastAddress.ColumnNumber - 1;
+						table.HeaderRowRegion = new WorksheetRegion(worksheet, firstRow, firstColumn, firstRow, lastColumn);
+						table.DataAreaRegion = new WorksheetRegion(worksheet, firstRow + 1, firstColumn, lastRow, lastColumn);
+						foreach (ClosedXML.Excel.IXLTableField field in xlTable.Fields)
+							table.Columns.Add(new WorksheetTableColumn(table, field.Name));
+						worksheet.Tables.Add(table);
+					}
+				}
+			}
+			return workbook;
+		}
+
+		private static object FromCellValue(ClosedXML.Excel.XLCellValue value)
+		{
+			if (value.IsBlank)
+				return null;
+			if (value.IsNumber)
+				return value.GetNumber();
+			if (value.IsBoolean)
+				return value.GetBoolean();
+			if (value.IsDateTime)
+				return value.GetDateTime();
+			return value.ToString();
+		}
+
+		/// <summary>The table styles every workbook offers.</summary>
+		public StandardTableStyleCollection StandardTableStyles { get; } = new StandardTableStyleCollection();
 
 		public Workbook()
 			: this(WorkbookFormat.Excel2007)
@@ -60,6 +106,8 @@ namespace Infragistics.Documents.Excel
 					foreach (WorksheetRow row in worksheet.Rows)
 						foreach (System.Collections.Generic.KeyValuePair<int, WorksheetCell> cell in row.Cells.Entries)
 							sheet.Cell(row.Index + 1, cell.Key + 1).Value = ToCellValue(cell.Value.Value);
+					foreach (WorksheetTable table in worksheet.Tables)
+						SaveTable(sheet, table);
 					foreach (System.Collections.Generic.KeyValuePair<ListDataValidationRule, WorksheetRegion> rule in worksheet.DataValidationRules)
 					{
 						ClosedXML.Excel.IXLDataValidation validation = sheet.Range(rule.Value.ToString(CellReferenceMode.A1, false)).CreateDataValidation();
@@ -76,6 +124,31 @@ namespace Infragistics.Documents.Excel
 					xl.AddWorksheet("Sheet1");
 				xl.SaveAs(stream);
 			}
+		}
+
+		/// <summary>A table with its style; its columns' sort conditions sort its rows and their filters become the table's filters.</summary>
+		private static void SaveTable(ClosedXML.Excel.IXLWorksheet sheet, WorksheetTable table)
+		{
+			ClosedXML.Excel.IXLTable xlTable = sheet.Range(table.HeaderRowRegion.FirstRow + 1, table.HeaderRowRegion.FirstColumn + 1,
+				table.DataAreaRegion.LastRow + 1, table.DataAreaRegion.LastColumn + 1).CreateTable(table.Name);
+			if (table.Style != null)
+				xlTable.Theme = ClosedXML.Excel.XLTableTheme.FromName(table.Style.Name);
+			System.Collections.Generic.List<string> sorts = new System.Collections.Generic.List<string>();
+			for (int i = 0; i < table.Columns.Count; i++)
+			{
+				WorksheetTableColumn column = table.Columns[i];
+				if (column.SortCondition != null)
+					sorts.Add(column.Name + (column.SortCondition.SortDirection == Sorting.SortDirection.Descending ? " DESC" : " ASC"));
+				Filtering.AverageFilter average = column.Filter as Filtering.AverageFilter;
+				if (average != null && average.Type == Filtering.AverageFilterType.AboveAverage)
+					xlTable.AutoFilter.Column(i + 1).AboveAverage();
+				else if (average != null)
+					xlTable.AutoFilter.Column(i + 1).BelowAverage();
+				else if (column.Filter is Filtering.YearToDateFilter)
+					xlTable.AutoFilter.Column(i + 1).Between(new DateTime(DateTime.Today.Year, 1, 1), DateTime.Today);
+			}
+			if (sorts.Count > 0)
+				xlTable.Sort(string.Join(", ", sorts));
 		}
 
 		private static ClosedXML.Excel.XLCellValue ToCellValue(object value)

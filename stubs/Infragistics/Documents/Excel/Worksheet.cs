@@ -47,6 +47,7 @@ namespace Infragistics.Documents.Excel
 		}
 
 		public WorksheetDisplayOptions DisplayOptions { get; } = new WorksheetDisplayOptions();
+		public WorksheetTableCollection Tables { get; } = new WorksheetTableCollection();
 		public DataValidationRuleCollection DataValidationRules { get; } = new DataValidationRuleCollection();
 	}
 }

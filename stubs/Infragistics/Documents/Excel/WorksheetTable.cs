@@ -10,6 +10,10 @@ namespace Infragistics.Documents.Excel
 		private readonly List<WorksheetTableColumn> columns = new List<WorksheetTableColumn>();
 
 		public Worksheet Worksheet { get; set; }
+		public string Name { get; set; }
+
+		/// <summary>The table's look (one of the workbook's standard table styles).</summary>
+		public WorksheetTableStyle Style { get; set; }
 
 		public SortSettings<WorksheetTableColumn> SortSettings
 		{

@@ -3,5 +3,11 @@ namespace Infragistics.Olap.Xmla
 {
 	public class XmlaInitialSettings
 	{
+		public string ServerUrl { get; set; }
+		public string Catalog { get; set; }
+		public string Cube { get; set; }
+		public string Rows { get; set; }
+		public string Columns { get; set; }
+		public string Measures { get; set; }
 	}
 }

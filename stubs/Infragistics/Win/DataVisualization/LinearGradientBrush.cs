@@ -5,6 +5,25 @@ namespace Infragistics.Win.DataVisualization
 {
     public class LinearGradientBrush : Brush
     {
-        public Collection<GradientStop> GradientStops { get; } = new Collection<GradientStop>();
+        public LinearGradientBrush()
+        {
+        }
+
+        /// <summary>A brush blending the colours at the offsets (one offset a colour) from startPoint to endPoint.</summary>
+        public LinearGradientBrush(Point? startPoint, Point? endPoint, System.Drawing.Color[] colors, double[] offsets)
+        {
+            if (startPoint.HasValue)
+                StartPoint = startPoint.Value;
+            if (endPoint.HasValue)
+                EndPoint = endPoint.Value;
+            for (int i = 0; i < colors.Length; i++)
+                GradientStops.Add(colors[i], offsets[i]);
+        }
+
+        public GradientStopCollection GradientStops { get; set; } = new GradientStopCollection();
+
+        /// <summary>Where the gradient starts, relative to the area filled (0 to 1).</summary>
+        public Point StartPoint { get; set; }
+        public Point EndPoint { get; set; } = new Point(1, 1);
     }
 }

@@ -8,5 +8,13 @@ namespace Infragistics.Win.DataVisualization
         public string ValueMemberPath { get; set; }
         public LabelsPosition LabelsPosition { get; set; }
         public bool ShowDefaultTooltip { get; set; }
+        public double LabelExtent { get; set; }
+        public double RadiusFactor { get; set; }
+        public double StartAngle { get; set; }
+        public OthersCategoryType OthersCategoryType { get; set; }
+        public string OthersCategoryText { get; set; }
+        public double OthersCategoryThreshold { get; set; }
+        public Infragistics.Portable.Components.UI.Visibility LeaderLineVisibility { get; set; }
+        public LegendBase Legend { get; set; }
     }
 }

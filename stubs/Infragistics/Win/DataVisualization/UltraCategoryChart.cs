@@ -13,6 +13,16 @@ namespace Infragistics.Win.DataVisualization
         public string CalloutsLabelMemberPath { get; set; }
         public string CalloutsXMemberPath { get; set; }
         public string CalloutsYMemberPath { get; set; }
+        public CategoryChartType ChartType { get; set; }
+        public CrosshairsDisplayMode CrosshairsDisplayMode { get; set; }
+        public bool CrosshairsSnapToData { get; set; }
+        public bool CrosshairsAnnotationEnabled { get; set; }
+        public string YAxisTitle { get; set; }
+        public double YAxisTitleAngle { get; set; }
+        public double YAxisTitleFontSize { get; set; }
+        public double YAxisTitleLeftMargin { get; set; }
+        public double YAxisTitleRightMargin { get; set; }
+        public Infragistics.Portable.Components.UI.VerticalAlignment YAxisTitleAlignment { get; set; }
         public System.Collections.ObjectModel.Collection<MarkerType> MarkerTypes { get; } = new System.Collections.ObjectModel.Collection<MarkerType>();
 
         public void BeginInit()

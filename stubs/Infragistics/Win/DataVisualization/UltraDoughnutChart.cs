@@ -9,12 +9,13 @@ namespace Infragistics.Win.DataVisualization
     {
         public Collection<RingSeries> Series { get; } = new Collection<RingSeries>();
         public bool AllowSliceExplosion { get; set; }
+        public double InnerExtent { get; set; }
 
-        public event EventHandler<DoughnutSliceClickEventArgs> SliceClick;
+        public event DoughnutSliceClickEventHandler SliceClick;
 
         protected virtual void OnSliceClick(DoughnutSliceClickEventArgs e)
         {
-            EventHandler<DoughnutSliceClickEventArgs> handler = this.SliceClick;
+            DoughnutSliceClickEventHandler handler = this.SliceClick;
             if (handler != null)
                 handler(this, e);
         }

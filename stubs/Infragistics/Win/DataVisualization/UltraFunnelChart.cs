@@ -19,6 +19,9 @@ namespace Infragistics.Win.DataVisualization
         public double FontSize { get; set; }
         public Point UpperBezierControlPoint { get; set; }
         public Point LowerBezierControlPoint { get; set; }
+        public bool AllowSliceSelection { get; set; }
+        public FunnelSliceDisplay FunnelSliceDisplay { get; set; }
+        public SliceStyle UnselectedSliceStyle { get; } = new SliceStyle();
 
         public void BeginInit()
         {

@@ -16,6 +16,9 @@ namespace Infragistics.Win.DataVisualization
         /// <summary>Milliseconds the needle takes to move to a new value.</summary>
         public int TransitionDuration { get; set; }
 
+        /// <summary>Whether the user may drag the needle to a new value.</summary>
+        public bool IsNeedleDraggingEnabled { get; set; }
+
         public Brush NeedleBrush { get; set; }
         public Brush NeedleOutline { get; set; }
         public Brush FontBrush { get; set; }

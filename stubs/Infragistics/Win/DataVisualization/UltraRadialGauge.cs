@@ -12,6 +12,35 @@ namespace Infragistics.Win.DataVisualization
         /// <summary>Milliseconds the needle takes to move to a new value.</summary>
         public int TransitionDuration { get; set; }
 
+        public double MinimumValue { get; set; }
+        public double MaximumValue { get; set; }
+        public Brush ScaleBrush { get; set; }
+        public double LabelExtent { get; set; }
+        public double ScaleStartAngle { get; set; }
+        public double ScaleEndAngle { get; set; }
+        public double ScaleStartExtent { get; set; }
+        public double ScaleEndExtent { get; set; }
+        public double ScaleOversweep { get; set; }
+        public Infragistics.Portable.Graphics.Media.SweepDirection ScaleSweepDirection { get; set; }
+        public double TickStartExtent { get; set; }
+        public double TickEndExtent { get; set; }
+        public double MinorTickStartExtent { get; set; }
+        public double MinorTickEndExtent { get; set; }
+        public double BackingStrokeThickness { get; set; }
+        public Brush BackingOutline { get; set; }
+        public Brush NeedleBrush { get; set; }
+        public Brush NeedleOutline { get; set; }
+        public Brush NeedlePivotBrush { get; set; }
+        public Brush NeedlePivotOutline { get; set; }
+
+        /// <summary>Whether the user may drag the needle to a new value.</summary>
+        public bool IsNeedleDraggingEnabled { get; set; }
+
+        /// <summary>Whether a dragged needle stays within the scale.</summary>
+        public bool IsNeedleDraggingConstrained { get; set; }
+
+        public System.Collections.ObjectModel.Collection<RadialGaugeRange> Ranges { get; } = new System.Collections.ObjectModel.Collection<RadialGaugeRange>();
+
         protected override Size DefaultSize
         {
             get { return new Size(300, 300); }

@@ -13,5 +13,8 @@ namespace Infragistics.Win.DataVisualization
         public int TrendLinePeriod { get; set; }
         public Infragistics.Portable.Components.UI.Visibility MarkerVisibility { get; set; }
         public UnknownValuePlotting UnknownValuePlotting { get; set; }
+        public double NormalRangeMinimum { get; set; }
+        public double NormalRangeMaximum { get; set; }
+        public Infragistics.Portable.Components.UI.Visibility NormalRangeVisibility { get; set; }
     }
 }

@@ -5,6 +5,7 @@ namespace Infragistics.Win.FormattedLinkLabel
 {
 	public class UltraFormattedTextEditor : System.Windows.Forms.Label
 	{
+		public new Appearance Appearance { get; set; } = new Appearance();
 		public object Value
 		{
 			get { return this.Text; }

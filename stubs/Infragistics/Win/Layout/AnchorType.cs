@@ -4,5 +4,13 @@ namespace Infragistics.Win.Layout
 	public enum AnchorType
 	{
 		Center,
+		North,
+		NorthEast,
+		East,
+		SouthEast,
+		South,
+		SouthWest,
+		West,
+		NorthWest,
 	}
 }

@@ -7,5 +7,6 @@ namespace Infragistics.Win.Misc
 		DropDownButtonOnly,
 		DropDownButtonOnRight,
 		SplitButton,
+		Normal,
 	}
 }

@@ -14,5 +14,15 @@ namespace Infragistics.Win.Misc
         public DefaultableBoolean UseOsThemes { get; set; }
         public Appearance PressedAppearance { get; set; } = new Appearance();
         public bool ShowOutline { get; set; } = true;
+        public System.Drawing.Color ImageTransparentColor { get; set; }
+        public System.Drawing.Color BackColorInternal { get; set; }
+        public bool WrapText { get; set; } = true;
+        public bool AcceptsFocus { get; set; } = true;
+
+        /// <summary>The image whose outline gives the button its shape (kept as set; the stand-in button stays square).</summary>
+        public System.Drawing.Image ShapeImage { get; set; }
+
+        /// <summary>The space around the button's content (a size, not a WinForms Padding).</summary>
+        public new System.Drawing.Size Padding { get; set; }
     }
 }

@@ -8,15 +8,27 @@ namespace Infragistics.Win.Misc
 	public class UltraDropDownButton : Button
 	{
 		public string PopupItemKey { get; set; }
-		public UltraToolbarsManager PopupItemProvider { get; set; }
+		public IPopupItemProvider PopupItemProvider { get; set; }
 		public SplitButtonDisplayStyle Style { get; set; }
 		public DefaultableBoolean UseOsThemes { get; set; }
+		public Appearance Appearance { get; set; } = new Appearance();
+		public Appearance PressedAppearance { get; set; } = new Appearance();
+		public UIElementButtonStyle ButtonStyle { get; set; }
+		public System.Drawing.Size ImageSize { get; set; }
+		public System.Drawing.Color BackColorInternal { get; set; }
+
+		/// <summary>The space around the button's content (a size, not a WinForms Padding).</summary>
+		public new System.Drawing.Size Padding { get; set; }
 
 		protected override void OnClick(EventArgs e)
 		{
 			base.OnClick(e);
-			if (this.PopupItemProvider != null && this.PopupItemKey != null)
-				this.PopupItemProvider.ShowPopup(this.PopupItemKey, this);
+			UltraToolbarsManager toolbarsManager = this.PopupItemProvider as UltraToolbarsManager;
+			if (toolbarsManager != null && this.PopupItemKey != null)
+				toolbarsManager.ShowPopup(this.PopupItemKey, this);
+			UltraPopupControlContainer container = this.PopupItemProvider as UltraPopupControlContainer;
+			if (container != null)
+				container.Show(this);
 		}
 	}
 }

@@ -19,9 +19,32 @@ namespace Infragistics.Win.Misc
 		}
 
 		public Size ExpandedSize { get; set; }
+
+		private bool expanded = true;
+
+		/// <summary>Whether the box shows its content; a change raises ExpandedStateChanged (the stand-in does not resize).</summary>
+		public bool Expanded
+		{
+			get { return this.expanded; }
+			set
+			{
+				if (this.expanded == value)
+					return;
+				this.expanded = value;
+				if (this.ExpandedStateChanged != null)
+					this.ExpandedStateChanged(this, EventArgs.Empty);
+			}
+		}
 		public GroupBoxHeaderClickAction HeaderClickAction { get; set; }
 		public GroupBoxHeaderPosition HeaderPosition { get; set; }
 		public GroupBoxViewStyle ViewStyle { get; set; }
+
+		/// <summary>Lays out the docked panel once the box exists (Mono's group box does not do it on its own after a suspended layout).</summary>
+		protected override void OnCreateControl()
+		{
+			base.OnCreateControl();
+			this.PerformLayout();
+		}
 
 		public void BeginInit()
 		{

@@ -8,6 +8,9 @@ namespace Infragistics.Win.Misc
 	{
 		public new GroupBoxBorderStyle BorderStyle { get; set; }
 		public Appearance HeaderAppearance { get; set; }
+		public GroupBoxViewStyle ViewStyle { get; set; }
+		public GroupBoxCaptionAlignment CaptionAlignment { get; set; }
+		public GroupBoxContentPadding ContentPadding { get; } = new GroupBoxContentPadding();
 
 		public void BeginInit() { }
 		public void EndInit() { }

@@ -17,6 +17,7 @@ namespace Infragistics.Win.Touch
 		}
 
 		public Control ContainingControl { get; set; }
+		public bool Enabled { get; set; } = true;
 
 		public void BeginInit()
 		{

@@ -4,8 +4,16 @@ using System.ComponentModel;
 
 namespace Infragistics.Win.UltraWinCalcManager
 {
-	public class UltraCalcManager : Component
+	public class UltraCalcManager : Component, ISupportInitialize
 	{
+		void ISupportInitialize.BeginInit()
+		{
+		}
+
+		void ISupportInitialize.EndInit()
+		{
+		}
+
 		public UltraCalcManager()
 		{
 		}
@@ -15,5 +23,8 @@ namespace Infragistics.Win.UltraWinCalcManager
 			if (container != null)
 				container.Add(this);
 		}
+
+		/// <summary>The form or control whose controls' formulas the manager evaluates (the stand-in only keeps it).</summary>
+		public System.Windows.Forms.Control ContainingControl { get; set; }
 	}
 }

@@ -1,6 +1,7 @@
-// Stand-in for the vendor control library (not its code): the chart control (keeps its settings, series and data; draws only its background, border and a line naming the chart type and the data it holds).
+// Stand-in for the vendor control library (not its code): the chart control (keeps its settings, series and data; draws only its background, border and a text naming the chart type, the data it holds and its series, layers, lines and annotations).
 using System;
 using System.Collections;
+using System.Collections.Generic;
 using System.ComponentModel;
 using System.Data;
 using System.Drawing;
@@ -221,7 +222,32 @@ namespace Infragistics.Win.UltraWinChart
 			else if (source is ICollection)
 				summary += string.Format(": {0} items", ((ICollection)source).Count);
 			else if (this.compositeChart.Series.Count > 0)
-				summary += string.Format(": {0} series", this.compositeChart.Series.Count);
+			{
+				int shownSeries = 0;
+				foreach (ISeries series in this.compositeChart.Series)
+					if (!(series is SeriesBase) || ((SeriesBase)series).Visible)
+						shownSeries++;
+				summary += string.Format(": {0} series, {1} shown", this.compositeChart.Series.Count, shownSeries);
+			}
+			foreach (ChartLayerAppearance layer in this.compositeChart.ChartLayers)
+				summary += string.Format("{0}{1} layer in {2}", Environment.NewLine, layer.ChartType, layer.ChartArea != null ? layer.ChartArea.Key : layer.ChartAreaKey);
+			foreach (CompositeLegend legend in this.compositeChart.Legends)
+			{
+				List<string> keys = new List<string>();
+				foreach (ChartLayerAppearance layer in legend.ChartLayers)
+					keys.Add(layer.Key);
+				summary += string.Format("{0}Legend of {1} at {2}", Environment.NewLine, string.Join(", ", keys), legend.Bounds);
+			}
+			foreach (LineAppearance line in this.lineChart.LineAppearances)
+				summary += string.Format("{0}{1}: {2} line, {3} to {4}, thickness {5}, symbol {6}", Environment.NewLine, line.Key, line.LineStyle.DrawStyle, line.LineStyle.StartStyle, line.LineStyle.EndStyle, line.Thickness, line.IconAppearance.Icon);
+			if (this.annotations.Annotations.Count > 0)
+			{
+				int shown = 0;
+				foreach (Annotation annotation in this.annotations.Annotations)
+					if (annotation.Visible)
+						shown++;
+				summary += string.Format("; {0} of {1} annotations shown", shown, this.annotations.Annotations.Count);
+			}
 			return summary;
 		}
 

@@ -14,7 +14,14 @@ namespace Infragistics.Win.UltraWinDataSource
 			this.ParentCollection = parentCollection;
 		}
 
-		public UltraDataRowsCollection ParentCollection { get; private set; }
+		/// <summary>A row the designer writes: column keys each followed by the cell's value; it joins a collection through AddRange.</summary>
+		public UltraDataRow(object[] columnKeysAndValues)
+		{
+			for (int i = 0; i + 1 < columnKeysAndValues.Length; i += 2)
+				this.values[(string)columnKeysAndValues[i]] = columnKeysAndValues[i + 1];
+		}
+
+		public UltraDataRowsCollection ParentCollection { get; internal set; }
 
 		public UltraDataBand Band
 		{
@@ -63,6 +70,12 @@ namespace Infragistics.Win.UltraWinDataSource
 				this.childRows.Add(childBandKey, rows);
 			}
 			return rows;
+		}
+
+		/// <summary>The rows of the child band at the given position under this row.</summary>
+		public UltraDataRowsCollection GetChildRows(int childBandIndex)
+		{
+			return this.GetChildRows(this.Band.ChildBands[childBandIndex].Key);
 		}
 
 		private object GetCellValue(UltraDataColumn column)

@@ -64,6 +64,30 @@ namespace Infragistics.Win.UltraWinDataSource
 			return row;
 		}
 
+		/// <summary>Adds a row holding the given values in column order; bound lists are told of it.</summary>
+		public UltraDataRow Add(params object[] cellValues)
+		{
+			UltraDataRow row = new UltraDataRow(this);
+			for (int i = 0; i < cellValues.Length; i++)
+				row[this.Band.Columns[i]] = cellValues[i];
+			this.rows.Add(row);
+			if (this.listChanged != null)
+				this.listChanged(this, new ListChangedEventArgs(ListChangedType.ItemAdded, this.rows.Count - 1));
+			return row;
+		}
+
+		/// <summary>Adds rows the designer made (UltraDataRow(columnKeysAndValues)); bound lists get a reset.</summary>
+		public void AddRange(object[] rows)
+		{
+			foreach (UltraDataRow row in rows)
+			{
+				row.ParentCollection = this;
+				this.rows.Add(row);
+			}
+			if (this.listChanged != null)
+				this.listChanged(this, new ListChangedEventArgs(ListChangedType.Reset, -1));
+		}
+
 		/// <summary>Removes all rows; bound lists get a reset.</summary>
 		public void Clear()
 		{

@@ -5,5 +5,8 @@ namespace Infragistics.Win.UltraWinEditors
     {
         /// <summary>The distance between tick marks, in track bar values.</summary>
         public double Frequency { get; set; }
+        public DefaultableBoolean Visible { get; set; }
+        /// <summary>The tick marks' distance from the track.</summary>
+        public int TrackOffset { get; set; }
     }
 }

@@ -5,5 +5,6 @@ namespace Infragistics.Win.UltraWinEditors
     {
         Default,
         WindowsXP,
+        Slider,
     }
 }

@@ -34,8 +34,10 @@ namespace Infragistics.Win.UltraWinEditors
         public GlyphInfoBase GlyphInfo { get; set; }
         public string StyleLibraryName { get; set; }
         public DefaultableBoolean UseOsThemes { get; set; }
+        public UIElementButtonStyle ButtonStyle { get; set; }
         public bool UseAppStyling { get; set; } = true;
         public System.Drawing.Color BackColorInternal { get; set; }
+        public bool UseMnemonics { get; set; } = true;
 
         public void BeginInit() { }
         public void EndInit() { }

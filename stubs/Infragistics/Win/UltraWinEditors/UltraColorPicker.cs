@@ -8,6 +8,7 @@ namespace Infragistics.Win.UltraWinEditors
 {
     public class UltraColorPicker : Control, ISupportInitialize
     {
+        public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
         private object value;
 
         public event EventHandler ColorChanged;

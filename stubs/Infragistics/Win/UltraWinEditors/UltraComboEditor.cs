@@ -52,7 +52,18 @@ namespace Infragistics.Win.UltraWinEditors
 				}
 				return this.valueList;
 			}
+			set
+			{
+				// A list given to the editor: its items become the editor's items.
+				this.items.Clear();
+				if (value != null)
+					foreach (ValueListItem item in value.ValueListItems)
+						this.items.Add(item);
+			}
 		}
+
+		public bool ShowOverflowIndicator { get; set; }
+		public bool LimitToList { get; set; }
 
 		/// <summary>The checked items, in list order.</summary>
 		public System.Collections.Generic.IList<ValueListItem> CheckedItems
@@ -82,6 +93,7 @@ namespace Infragistics.Win.UltraWinEditors
 		public AppearancesCollection Appearances { get; } = new AppearancesCollection();
 
 		public new Infragistics.Win.AutoCompleteMode AutoCompleteMode { get; set; }
+		public Infragistics.Win.AutoSuggestFilterMode AutoSuggestFilterMode { get; set; }
 
 		public ButtonDisplayStyle DropDownButtonDisplayStyle { get; set; }
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
@@ -89,6 +101,17 @@ namespace Infragistics.Win.UltraWinEditors
 		public bool Nullable { get; set; } = true;
 
 		/// <summary>The index of the first item whose display text starts with the text (case-insensitive), or -1.</summary>
+		public int DropDownListWidth { get; set; }
+		public DropDownListAlignment DropDownListAlignment { get; set; }
+
+		private readonly EditorWithCombo editor = new EditorWithCombo();
+
+		/// <summary>The combo's editor (the stand-in's list is dropped down by the combo box itself).</summary>
+		public EditorWithCombo Editor
+		{
+			get { return this.editor; }
+		}
+
 		public new int FindString(string s)
 		{
 			for (int i = 0; i < this.items.Count; i++)

@@ -7,6 +7,35 @@ namespace Infragistics.Win.UltraWinEditors
 	public class UltraCurrencyEditor : TextBox, ISupportInitialize
 	{
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
+		public DefaultableBoolean UseOsThemes { get; set; }
+		public UIElementButtonStyle ButtonStyle { get; set; }
+		public ButtonDisplayStyle SpinButtonDisplayStyle { get; set; }
+		public ButtonAlignment SpinButtonAlignment { get; set; }
+		public bool SpinWrap { get; set; }
+		public decimal SpinIncrement { get; set; }
+		public string MaskInput { get; set; }
+		public string FormatString { get; set; }
+		public Infragistics.Win.UltraWinMaskedEdit.MaskMode MaskDisplayMode { get; set; }
+		public decimal MinValue { get; set; }
+		public decimal MaxValue { get; set; }
+		private decimal value;
+
+		/// <summary>The amount (a change raises ValueChanged); it shows as the text in the FormatString's format.</summary>
+		public decimal Value
+		{
+			get { return this.value; }
+			set
+			{
+				bool changed = this.value != value;
+				this.value = value;
+				this.Text = value.ToString(this.FormatString);
+				if (changed && this.ValueChanged != null)
+					this.ValueChanged(this, System.EventArgs.Empty);
+			}
+		}
+
+		/// <summary>Raised when Value changes.</summary>
+		public event System.EventHandler ValueChanged;
 
 		void ISupportInitialize.BeginInit()
 		{

@@ -5,13 +5,18 @@ using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinEditors
 {
-	/// <summary>Value is the picker's date (a date-time); setting a new one raises ValueChanged.</summary>
+	/// <summary>Value is the picker's date (a date-time, kept within MinDate..MaxDate); setting a new one raises ValueChanged.</summary>
 	public class UltraDateTimeEditor : DateTimePicker, ISupportInitialize
 	{
 		public new object Value
 		{
 			get { return base.Value; }
-			set { base.Value = Convert.ToDateTime(value); }
+			set
+			{
+				// A date outside MinDate..MaxDate is held at the nearest bound (the picker would throw).
+				DateTime date = Convert.ToDateTime(value);
+				base.Value = date < this.MinDate ? this.MinDate : date > this.MaxDate ? this.MaxDate : date;
+			}
 		}
 
 		public DateTime DateTime
@@ -22,6 +27,10 @@ namespace Infragistics.Win.UltraWinEditors
 
 		public Infragistics.Win.UltraWinMaskedEdit.MaskMode MaskDisplayMode { get; set; }
 		public ButtonDisplayStyle SpinButtonDisplayStyle { get; set; }
+		public ButtonAlignment SpinButtonAlignment { get; set; }
+		public bool SpinWrap { get; set; }
+		public DateTimeIncrement SpinIncrement { get; set; }
+		public string MaskInput { get; set; }
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 
 		void ISupportInitialize.BeginInit()

@@ -10,24 +10,72 @@ namespace Infragistics.Win.UltraWinEditors
 	{
 		public new object Value
 		{
-			get { return this.DecimalPlaces == 0 ? (object)decimal.ToInt32(base.Value) : base.Value; }
+			get { return this.NumericType == NumericType.Double ? (object)decimal.ToDouble(base.Value) : this.DecimalPlaces == 0 ? (object)decimal.ToInt32(base.Value) : base.Value; }
 			set { base.Value = Convert.ToDecimal(value); }
 		}
 
+		private decimal minValue;
+		private decimal maxValue = 100;
+		private NumericType numericType;
+
+		public UltraNumericEditor()
+		{
+			// The limits are MinValue and MaxValue; a value outside them is kept as set.
+			this.Minimum = decimal.MinValue;
+			this.Maximum = decimal.MaxValue;
+		}
+
+		/// <summary>The lowest value the spin buttons reach; setting it leaves Value as it is.</summary>
 		public object MinValue
 		{
-			get { return this.Minimum; }
-			set { this.Minimum = Convert.ToDecimal(value); }
+			get { return this.minValue; }
+			set { this.minValue = Convert.ToDecimal(value); }
 		}
 
+		/// <summary>The highest value the spin buttons reach; setting it leaves Value as it is.</summary>
 		public object MaxValue
 		{
-			get { return this.Maximum; }
-			set { this.Maximum = Convert.ToDecimal(value); }
+			get { return this.maxValue; }
+			set { this.maxValue = Convert.ToDecimal(value); }
 		}
 
+		/// <summary>A Double editor shows two decimals unless DecimalPlaces says otherwise.</summary>
+		public NumericType NumericType
+		{
+			get { return this.numericType; }
+			set
+			{
+				this.numericType = value;
+				if (value == NumericType.Double && this.DecimalPlaces == 0)
+					this.DecimalPlaces = 2;
+			}
+		}
+
+		/// <summary>A spin step up: past MaxValue it wraps to MinValue with SpinWrap, else stops at MaxValue.</summary>
+		public override void UpButton()
+		{
+			decimal next = base.Value + this.Increment;
+			base.Value = next <= this.maxValue ? next : this.SpinWrap ? this.minValue : this.maxValue;
+		}
+
+		/// <summary>A spin step down: below MinValue it wraps to MaxValue with SpinWrap, else stops at MinValue.</summary>
+		public override void DownButton()
+		{
+			decimal next = base.Value - this.Increment;
+			base.Value = next >= this.minValue ? next : this.SpinWrap ? this.maxValue : this.minValue;
+		}
+		public string MaskInput { get; set; }
 		public char PromptChar { get; set; }
 		public ButtonDisplayStyle SpinButtonDisplayStyle { get; set; }
+		public ButtonAlignment SpinButtonAlignment { get; set; }
+		public bool SpinWrap { get; set; }
+
+		/// <summary>The step of the spin buttons (the up-down's increment).</summary>
+		public object SpinIncrement
+		{
+			get { return this.Increment; }
+			set { this.Increment = Convert.ToDecimal(value); }
+		}
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 
 		void ISupportInitialize.BeginInit()

@@ -25,6 +25,7 @@ namespace Infragistics.Win.UltraWinEditors
         public event System.EventHandler ValueChanged;
 
         public int ItemSpacingVertical { get; set; }
+        public int ItemSpacingHorizontal { get; set; }
 
         /// <summary>The index of the checked item (-1 for none); a change raises ValueChanged.</summary>
         public int CheckedIndex

@@ -29,6 +29,22 @@ namespace Infragistics.Win.UltraWinEditors
 		public DefaultableBoolean UseOsThemes { get; set; }
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 		public IUIElementCreationFilter CreationFilter { get; set; }
+		public bool AlwaysInEditMode { get; set; }
+		public System.Drawing.Color ImageTransparentColor { get; set; }
+		public EditorButtonsCollection ButtonsRight { get; } = new EditorButtonsCollection();
+		public bool Nullable { get; set; } = true;
+
+		/// <summary>The scroll bars of a multiline editor (any but None makes it multiline).</summary>
+		public ScrollBars Scrollbars
+		{
+			get { return this.ScrollBars; }
+			set
+			{
+				this.Multiline = value != ScrollBars.None;
+				this.ScrollBars = value;
+			}
+		}
+		public Infragistics.Win.UltraWinSpellChecker.UltraSpellChecker SpellChecker { get; set; }
 
 		public void BeginInit()
 		{

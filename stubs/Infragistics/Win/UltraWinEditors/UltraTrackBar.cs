@@ -32,5 +32,60 @@ namespace Infragistics.Win.UltraWinEditors
         public TrackBarTickmarkSettings TickmarkSettingsMajor { get; } = new TrackBarTickmarkSettings();
         public TrackBarTickmarkSettings TickmarkSettingsMinor { get; } = new TrackBarTickmarkSettings();
         public TrackBarMidpointSettings MidpointSettings { get; } = new TrackBarMidpointSettings();
+
+        public TrackBarButtonSettings ButtonSettings { get; } = new TrackBarButtonSettings();
+        public Appearance ThumbAppearance { get; } = new Appearance();
+        public int TrackThickness { get; set; }
+        public TrackClickAction TrackClickAction { get; set; }
+        public DefaultableBoolean UseOsThemes { get; set; }
+        public IUIElementDrawFilter DrawFilter { get; set; }
+
+        /// <summary>Raised before a user action (keyboard or mouse) moves the value; the handler may change NewValue or cancel.</summary>
+        public event System.EventHandler<TrackBarValueChangingEventArgs> ValueObjectChanging;
+
+        private int valueBeforeScroll;
+        private bool mouseDown;
+
+        // The value before a user action, kept when a key or mouse button goes down.
+        protected override void OnKeyDown(KeyEventArgs e)
+        {
+            this.valueBeforeScroll = this.Value;
+            base.OnKeyDown(e);
+        }
+
+        protected override void OnMouseDown(MouseEventArgs e)
+        {
+            this.valueBeforeScroll = this.Value;
+            this.mouseDown = true;
+            base.OnMouseDown(e);
+        }
+
+        protected override void OnMouseUp(MouseEventArgs e)
+        {
+            this.mouseDown = false;
+            base.OnMouseUp(e);
+        }
+
+        /// <summary>
+        /// A user action moved the value: ValueObjectChanging is raised with the new value (a click
+        /// on the track as MouseClick, a step up or down as the increment or decrement button), and
+        /// the value the handler leaves is kept (a cancel restores the old one).
+        /// </summary>
+        protected override void OnScroll(System.EventArgs e)
+        {
+            int oldValue = this.valueBeforeScroll;
+            int newValue = this.Value;
+            if (newValue != oldValue && this.ValueObjectChanging != null)
+            {
+                TrackBarActionSource source = this.mouseDown ? TrackBarActionSource.MouseClick
+                    : newValue > oldValue ? TrackBarActionSource.IncrementButton : TrackBarActionSource.DecrementButton;
+                TrackBarValueChangingEventArgs args = new TrackBarValueChangingEventArgs(source, newValue);
+                this.ValueObjectChanging(this, args);
+                int result = args.Cancel ? oldValue : System.Convert.ToInt32(args.NewValue);
+                this.Value = System.Math.Max(this.Minimum, System.Math.Min(this.Maximum, result));
+            }
+            this.valueBeforeScroll = this.Value;
+            base.OnScroll(e);
+        }
     }
 }

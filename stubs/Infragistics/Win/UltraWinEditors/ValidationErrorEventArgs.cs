@@ -7,5 +7,7 @@ namespace Infragistics.Win.UltraWinEditors
 	public class ValidationErrorEventArgs : EventArgs
 	{
 		public bool RetainFocus { get; set; }
+		public System.Windows.Forms.Control Control { get; set; }
+		public Infragistics.Win.Misc.NotificationSettings NotificationSettings { get; set; }
 	}
 }

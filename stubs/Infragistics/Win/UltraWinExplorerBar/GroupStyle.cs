@@ -7,6 +7,8 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		SmallImagesWithText,
 		LargeImagesWithText,
 		LargeImagesOnly,
+		LargeImages,
+		OutlookNavigatorControlContainer,
 		ControlContainer,
 		Office2007
 	}

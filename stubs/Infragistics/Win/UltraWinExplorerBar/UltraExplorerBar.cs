@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): an explorer bar (drawn plainly: the selected group's container fills the bar above a strip of group headers; a click on a header selects its group).
+// Stand-in for the vendor control library (not its code): an explorer bar (drawn plainly: the selected group's container, or else its items, fill the bar above a strip of group headers; a click on a header selects its group, on an item raises ItemClick).
 using System;
 using System.ComponentModel;
 using System.Drawing;
@@ -23,6 +23,119 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			get { return this.groups; }
 		}
 
+		public event GroupEventHandler ActiveGroupChanged;
+		public event CancelableGroupEventHandler ActiveGroupChanging;
+		public event ItemEventHandler ActiveItemChanged;
+		public event CancelableItemEventHandler ActiveItemChanging;
+		public event CancelableContextMenuInitializingEventHandler ContextMenuInitializing;
+		public event GroupEventHandler GroupAdded;
+		public event CancelableGroupEventHandler GroupAdding;
+		public event GroupEventHandler GroupClick;
+		public event GroupEventHandler GroupCollapsed;
+		public event CancelableGroupEventHandler GroupCollapsing;
+		public event CancelableGroupEventHandler GroupDragging;
+		public event GroupDragOverEventHandler GroupDragOver;
+		public event GroupDroppedEventHandler GroupDropped;
+		public event GroupEventHandler GroupEnteredEditMode;
+		public event CancelableGroupEventHandler GroupEnteringEditMode;
+		public event GroupEventHandler GroupExitedEditMode;
+		public event CancelableGroupExitingEditModeEventHandler GroupExitingEditMode;
+		public event GroupEventHandler GroupExpanded;
+		public event CancelableGroupEventHandler GroupExpanding;
+		public event GroupEventHandler GroupRemoved;
+		public event CancelableGroupEventHandler GroupRemoving;
+		public event ItemEventHandler ItemAdded;
+		public event CancelableItemEventHandler ItemAdding;
+		public event ItemEventHandler ItemCheckStateChanged;
+		public event CancelableItemEventHandler ItemCheckStateChanging;
+		public event ItemEventHandler ItemClick;
+		public event ItemEventHandler ItemDoubleClick;
+		public event CancelableItemEventHandler ItemDragging;
+		public event ItemDragOverEventHandler ItemDragOver;
+		public event ItemDroppedEventHandler ItemDropped;
+		public event ItemEventHandler ItemEnteredEditMode;
+		public event CancelableItemEventHandler ItemEnteringEditMode;
+		public event ItemEventHandler ItemExitedEditMode;
+		public event CancelableItemExitingEditModeEventHandler ItemExitingEditMode;
+		public event ItemEventHandler ItemRemoved;
+		public event CancelableItemEventHandler ItemRemoving;
+		public event GroupEventHandler SelectedGroupChanged;
+		public event CancelableGroupEventHandler SelectedGroupChanging;
+
+		/// <summary>The user's clicks, drags and caption edits raise the other events; the stand-in raises these for groups and items
+		/// added and removed through the collections (Add(), RemoveAt) and for a change of the selected group.</summary>
+		internal bool OnGroupAdding(UltraExplorerBarGroup group)
+		{
+			CancelableGroupEventArgs e = new CancelableGroupEventArgs(group);
+			if (this.GroupAdding != null)
+				this.GroupAdding(this, e);
+			return !e.Cancel;
+		}
+
+		internal void OnGroupAdded(UltraExplorerBarGroup group)
+		{
+			if (this.GroupAdded != null)
+				this.GroupAdded(this, new GroupEventArgs(group));
+		}
+
+		internal bool OnGroupRemoving(UltraExplorerBarGroup group)
+		{
+			CancelableGroupEventArgs e = new CancelableGroupEventArgs(group);
+			if (this.GroupRemoving != null)
+				this.GroupRemoving(this, e);
+			return !e.Cancel;
+		}
+
+		internal void OnGroupRemoved(UltraExplorerBarGroup group)
+		{
+			if (this.GroupRemoved != null)
+				this.GroupRemoved(this, new GroupEventArgs(group));
+		}
+
+		internal bool OnItemAdding(UltraExplorerBarItem item)
+		{
+			CancelableItemEventArgs e = new CancelableItemEventArgs(item);
+			if (this.ItemAdding != null)
+				this.ItemAdding(this, e);
+			return !e.Cancel;
+		}
+
+		internal void OnItemAdded(UltraExplorerBarItem item)
+		{
+			if (this.ItemAdded != null)
+				this.ItemAdded(this, new ItemEventArgs(item));
+		}
+
+		internal bool OnItemRemoving(UltraExplorerBarItem item)
+		{
+			CancelableItemEventArgs e = new CancelableItemEventArgs(item);
+			if (this.ItemRemoving != null)
+				this.ItemRemoving(this, e);
+			return !e.Cancel;
+		}
+
+		internal void OnItemRemoved(UltraExplorerBarItem item)
+		{
+			if (this.ItemRemoved != null)
+				this.ItemRemoved(this, new ItemEventArgs(item));
+		}
+
+		/// <summary>The space around the groups.</summary>
+		public Margins Margins { get; } = new Margins();
+		public UltraExplorerBarItemSettings ItemSettings { get; } = new UltraExplorerBarItemSettings();
+		public DefaultableBoolean UseLargeGroupHeaderImages { get; set; }
+		public DefaultableBoolean UseOsThemes { get; set; }
+
+		/// <summary>The setting, with Default counting as True.</summary>
+		public bool UseOsThemesResolved
+		{
+			get { return this.UseOsThemes != DefaultableBoolean.False; }
+		}
+
+		public int ColumnSpacing { get; set; }
+		public int ColumnCount { get; set; } = 1;
+		public bool NavigationOverflowButtonAreaVisible { get; set; } = true;
+
 		public ImageList ImageListLarge { get; set; }
 		public Size ImageSizeLarge { get; set; }
 		public UltraExplorerBarStyle Style { get; set; }
@@ -31,6 +144,30 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public UIElementBorderStyle BorderStyle { get; set; }
 		public UltraExplorerBarGroupSettings GroupSettings { get; } = new UltraExplorerBarGroupSettings();
 		public int GroupSpacing { get; set; }
+		public DefaultableBoolean AcceptsFocus { get; set; }
+		public IUIElementDrawFilter DrawFilter { get; set; }
+
+		private IUIElementCreationFilter creationFilter;
+		private UltraExplorerBarUIElement uiElement;
+
+		/// <summary>A filter shaping the bar's elements (asked whenever they are made again).</summary>
+		public IUIElementCreationFilter CreationFilter
+		{
+			get { return this.creationFilter; }
+			set { this.creationFilter = value; this.UIElement.DirtyChildElements(true); }
+		}
+
+		/// <summary>The element covering the bar (its rectangle the client area).</summary>
+		public UltraExplorerBarUIElement UIElement
+		{
+			get
+			{
+				if (this.uiElement == null)
+					this.uiElement = new UltraExplorerBarUIElement(this);
+				this.uiElement.Rect = this.ClientRectangle;
+				return this.uiElement;
+			}
+		}
 
 		/// <summary>The group whose container is shown; the first group until another is selected.</summary>
 		public UltraExplorerBarGroup SelectedGroup
@@ -43,9 +180,20 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			}
 			set
 			{
+				if (value != this.SelectedGroup)
+				{
+					CancelableGroupEventArgs e = new CancelableGroupEventArgs(value);
+					if (this.SelectedGroupChanging != null)
+						this.SelectedGroupChanging(this, e);
+					if (e.Cancel)
+						return;
+				}
+				bool changed = value != this.SelectedGroup;
 				this.selectedGroup = value;
 				this.PerformLayout();
 				this.Invalidate();
+				if (changed && this.SelectedGroupChanged != null)
+					this.SelectedGroupChanged(this, new GroupEventArgs(value));
 			}
 		}
 
@@ -79,7 +227,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 				UltraExplorerBarContainerControl container = control as UltraExplorerBarContainerControl;
 				if (container == null)
 					continue;
-				bool shown = selected != null && selected.Container == container;
+				bool shown = selected != null && selected.HasContainer && selected.Container == container;
 				container.Visible = shown;
 				if (shown)
 					container.Bounds = area;
@@ -97,6 +245,20 @@ namespace Infragistics.Win.UltraWinExplorerBar
 				e.Graphics.DrawRectangle(SystemPens.ControlDarkDark, header.X, header.Y, header.Width - 1, header.Height - 1);
 				TextRenderer.DrawText(e.Graphics, group.Text, this.Font, header, this.ForeColor, TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
 			}
+			UltraExplorerBarGroup selected = this.SelectedGroup;
+			if (selected != null && !selected.HasContainer)
+			{
+				for (int i = 0; i < selected.Items.Count; i++)
+					TextRenderer.DrawText(e.Graphics, selected.Items[i].Text ?? selected.Items[i].Key, this.Font, this.GetItemBounds(i), this.ForeColor, TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
+			}
+		}
+
+		private const int ItemHeight = 22;
+
+		/// <summary>The line of the selected group's item (a group without a container lists its items from the top).</summary>
+		private Rectangle GetItemBounds(int index)
+		{
+			return new Rectangle(8, index * ItemHeight + 4, Math.Max(0, this.ClientSize.Width - 8), ItemHeight);
 		}
 
 		protected override void OnMouseDown(MouseEventArgs e)
@@ -106,6 +268,14 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			{
 				if (this.GetHeaderBounds(i).Contains(e.Location))
 					this.SelectedGroup = this.groups[i];
+			}
+			UltraExplorerBarGroup selected = this.SelectedGroup;
+			if (selected == null || selected.HasContainer || e.Button != MouseButtons.Left)
+				return;
+			for (int i = 0; i < selected.Items.Count; i++)
+			{
+				if (this.GetItemBounds(i).Contains(e.Location) && this.ItemClick != null)
+					this.ItemClick(this, new ItemEventArgs(selected.Items[i]));
 			}
 		}
 	}

@@ -5,10 +5,51 @@ namespace Infragistics.Win.UltraWinExplorerBar
 	{
 		private readonly UltraExplorerBarGroupSettings settings = new UltraExplorerBarGroupSettings();
 
+		public UltraExplorerBarGroup()
+		{
+			this.Items.Group = this;
+		}
+
+		/// <summary>The explorer bar whose groups hold this group.</summary>
+		internal UltraExplorerBar Bar { get; set; }
+
+		/// <summary>The group's place in its explorer bar, -1 when in none.</summary>
+		public int Index
+		{
+			get { return this.Bar == null ? -1 : this.Bar.Groups.IndexOf(this); }
+		}
+
+		/// <summary>The number of columns the group takes when the bar has several.</summary>
+		public int ColumnsSpanned { get; set; } = 1;
+
 		public string Key { get; set; }
 		public string Text { get; set; }
 		public string ForceApplyResources { get; set; }
-		public UltraExplorerBarContainerControl Container { get; set; }
+		private UltraExplorerBarContainerControl container;
+
+		/// <summary>The panel the group shows in place of items (control container style); made on first use and added to the bar.</summary>
+		public UltraExplorerBarContainerControl Container
+		{
+			get
+			{
+				if (this.container == null && this.Bar != null)
+				{
+					this.container = new UltraExplorerBarContainerControl();
+					this.Bar.Controls.Add(this.container);
+				}
+				return this.container;
+			}
+			set { this.container = value; }
+		}
+		public bool Expanded { get; set; } = true;
+
+		/// <summary>Whether the group's container was made (a group without one shows its items).</summary>
+		internal bool HasContainer
+		{
+			get { return this.container != null; }
+		}
+		public UltraExplorerBarItemsCollection Items { get; } = new UltraExplorerBarItemsCollection();
+		public UltraExplorerBarItemSettings ItemSettings { get; } = new UltraExplorerBarItemSettings();
 
 		public UltraExplorerBarGroupSettings Settings
 		{

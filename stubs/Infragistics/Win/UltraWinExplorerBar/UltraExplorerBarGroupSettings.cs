@@ -15,5 +15,6 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public DefaultableBoolean AllowDrag { get; set; }
 		public DefaultableBoolean ShowExpansionIndicator { get; set; }
 		public ItemAreaInnerMargins ItemAreaInnerMargins { get; } = new ItemAreaInnerMargins();
+		public ItemAreaOuterMargins ItemAreaOuterMargins { get; } = new ItemAreaOuterMargins();
 	}
 }

@@ -47,14 +47,40 @@ namespace Infragistics.Win.UltraWinExplorerBar
 
 		public void Add(UltraExplorerBarGroup group)
 		{
+			group.Bar = this.owner;
 			this.groups.Add(group);
 			this.owner.OnGroupsChanged();
 		}
 
 		public void AddRange(UltraExplorerBarGroup[] groups)
 		{
+			foreach (UltraExplorerBarGroup group in groups)
+				group.Bar = this.owner;
 			this.groups.AddRange(groups);
 			this.owner.OnGroupsChanged();
+		}
+
+		/// <summary>Adds a new group (GroupAdding can cancel it; GroupAdded follows); null when cancelled.</summary>
+		public UltraExplorerBarGroup Add()
+		{
+			UltraExplorerBarGroup group = new UltraExplorerBarGroup { Text = "New Group" };
+			if (!this.owner.OnGroupAdding(group))
+				return null;
+			this.Add(group);
+			this.owner.OnGroupAdded(group);
+			return group;
+		}
+
+		/// <summary>Removes the group at the index (GroupRemoving can cancel it; GroupRemoved follows).</summary>
+		public void RemoveAt(int index)
+		{
+			UltraExplorerBarGroup group = this.groups[index];
+			if (!this.owner.OnGroupRemoving(group))
+				return;
+			this.groups.RemoveAt(index);
+			group.Bar = null;
+			this.owner.OnGroupsChanged();
+			this.owner.OnGroupRemoved(group);
 		}
 
 		public void Clear()

@@ -16,5 +16,8 @@ namespace Infragistics.Win.UltraWinForm
         Standard,
         Custom,
         Popup,
+        Office2010,
+        Format39,
+        Flat,
     }
 }

@@ -6,6 +6,11 @@ namespace Infragistics.Win.UltraWinGauge
 {
 	public class UltraGauge : Control
 	{
+		public UltraGauge()
+		{
+			this.SetStyle(ControlStyles.SupportsTransparentBackColor, true);
+		}
+
 		public GaugeCollection Gauges { get; } = new GaugeCollection();
 	}
 }

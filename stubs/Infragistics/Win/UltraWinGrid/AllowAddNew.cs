@@ -4,6 +4,8 @@ namespace Infragistics.Win.UltraWinGrid
 	public enum AllowAddNew
 	{
 		No,
-		FixedAddRowOnTop
+		FixedAddRowOnTop,
+		TemplateOnTop,
+		TemplateOnBottom
 	}
 }

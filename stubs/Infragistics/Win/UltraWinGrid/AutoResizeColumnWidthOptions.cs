@@ -10,5 +10,6 @@ namespace Infragistics.Win.UltraWinGrid
 		IncludeHeader = 1,
 		IncludeCells = 2,
 		IncludeSummaryRows = 4,
+		All = IncludeHeader | IncludeCells | IncludeSummaryRows,
 	}
 }

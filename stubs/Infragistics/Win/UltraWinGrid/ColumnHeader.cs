@@ -4,6 +4,8 @@ namespace Infragistics.Win.UltraWinGrid
 	public class ColumnHeader : HeaderBase
 	{
 		public int VisiblePosition { get; set; }
+		public bool Fixed { get; set; }
+		public DefaultableBoolean FixOnRight { get; set; }
 		public TextOrientationInfo TextOrientation { get; set; }
 
 		/// <summary>The column this header heads.</summary>

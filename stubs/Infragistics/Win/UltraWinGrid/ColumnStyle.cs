@@ -4,7 +4,9 @@ namespace Infragistics.Win.UltraWinGrid
 	public enum ColumnStyle
 	{
 		Default,
+		DropDown,
 		DropDownList,
-		Button
+		Button,
+		DropDownValidate
 	}
 }

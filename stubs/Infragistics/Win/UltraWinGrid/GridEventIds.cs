@@ -8,5 +8,7 @@ namespace Infragistics.Win.UltraWinGrid
 		InitializeRow,
 		AfterSelectChange,
 		ClickCellButton,
+		BeforeRowActivate,
+		AfterRowActivate,
 	}
 }

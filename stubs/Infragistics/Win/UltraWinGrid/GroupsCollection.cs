@@ -7,6 +7,35 @@ namespace Infragistics.Win.UltraWinGrid
 	public class GroupsCollection : IEnumerable<UltraGridGroup>
 	{
 		private readonly List<UltraGridGroup> groups = new List<UltraGridGroup>();
+		private readonly UltraGridBand band;
+
+		public GroupsCollection()
+		{
+		}
+
+		internal GroupsCollection(UltraGridBand band)
+		{
+			this.band = band;
+		}
+
+		/// <summary>Adds a group with the key to the band.</summary>
+		public UltraGridGroup Add(string key)
+		{
+			UltraGridGroup group = new UltraGridGroup(this.band) { Key = key };
+			this.groups.Add(group);
+			return group;
+		}
+
+		public UltraGridGroup this[string key]
+		{
+			get
+			{
+				foreach (UltraGridGroup group in this.groups)
+					if (group.Key == key)
+						return group;
+				throw new System.ArgumentException("No group with the key '" + key + "'.", "key");
+			}
+		}
 
 		public int Count
 		{

@@ -5,5 +5,6 @@ namespace Infragistics.Win.UltraWinGrid
 	{
 		public Insets LabelInsets { get; } = new Insets();
 		public Insets CellInsets { get; } = new Insets();
+		public UltraGridGroup ParentGroup { get; set; }
 	}
 }

@@ -8,7 +8,11 @@ namespace Infragistics.Win.UltraWinGrid
 		internal Selected(UltraGrid grid)
 		{
 			this.cells = new SelectedCellsCollection(grid);
+			this.Columns = new SelectedColsCollection(grid);
 		}
+
+		/// <summary>The selected column headers.</summary>
+		public SelectedColsCollection Columns { get; private set; }
 
 		public SelectedCellsCollection Cells
 		{

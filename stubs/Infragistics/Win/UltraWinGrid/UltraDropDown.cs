@@ -4,8 +4,111 @@ using System.ComponentModel;
 
 namespace Infragistics.Win.UltraWinGrid
 {
-	public class UltraDropDown : UltraDropDownBase, ISupportInitialize
+	public class UltraDropDown : UltraDropDownBase, ISupportInitialize, IValueList
 	{
+		private readonly UltraGridLayout displayLayout = new UltraGridLayout();
+		private System.Collections.IList list;
+		private int selectedItemIndex = -1;
+
+		public UltraDropDown()
+		{
+			this.displayLayout.grid = this;
+		}
+
+		public UltraGridLayout DisplayLayout
+		{
+			get { return this.displayLayout; }
+		}
+
+		/// <summary>The field of the rows that is a cell's value.</summary>
+		public string ValueMember { get; set; }
+
+		/// <summary>The field of the rows that a cell shows (the value member when none is set).</summary>
+		public string DisplayMember { get; set; }
+
+		public object DataSource { get; private set; }
+		public string DataMember { get; private set; }
+
+		/// <summary>The drop-down's rows are the list's rows.</summary>
+		public void SetDataBinding(object dataSource, string dataMember)
+		{
+			this.DataSource = dataSource;
+			this.DataMember = dataMember;
+			this.list = System.Windows.Forms.ListBindingHelper.GetList(dataSource, dataMember) as System.Collections.IList;
+		}
+
+		private object Field(int index, string member)
+		{
+			object row = this.list[index];
+			System.ComponentModel.PropertyDescriptor property = string.IsNullOrEmpty(member) ? null : System.Windows.Forms.ListBindingHelper.GetListItemProperties(this.list).Find(member, true);
+			return property == null ? row : property.GetValue(row);
+		}
+
+		public int ItemCount
+		{
+			get { return this.list == null ? 0 : this.list.Count; }
+		}
+
+		public string GetText(int index)
+		{
+			object text = this.Field(index, string.IsNullOrEmpty(this.DisplayMember) ? this.ValueMember : this.DisplayMember);
+			return text == null ? null : text.ToString();
+		}
+
+		/// <summary>The value member of the row whose display text is the text.</summary>
+		public object GetValue(string text, ref int index)
+		{
+			for (int i = 0; i < this.ItemCount; i++)
+				if (this.GetText(i) == text)
+				{
+					index = i;
+					return this.Field(i, this.ValueMember);
+				}
+			index = -1;
+			return null;
+		}
+
+		/// <summary>The display text of the row whose value member holds the value.</summary>
+		public string GetText(object dataValue, ref int index)
+		{
+			for (int i = 0; i < this.ItemCount; i++)
+				if (object.Equals(this.Field(i, this.ValueMember), dataValue))
+				{
+					index = i;
+					return this.GetText(i);
+				}
+			index = -1;
+			return null;
+		}
+
+		/// <summary>The stand-in's drop-down never opens.</summary>
+		public bool IsDroppedDown
+		{
+			get { return false; }
+		}
+
+		void IValueList.Activate(IValueListOwner owner)
+		{
+		}
+
+		void IValueList.DeActivate(IValueListOwner owner)
+		{
+		}
+
+		bool IValueList.DropDown(System.Drawing.Rectangle rect, int selectedItemIndex, string text)
+		{
+			this.selectedItemIndex = selectedItemIndex;
+			return false;
+		}
+
+		void IValueList.CloseUp()
+		{
+		}
+
+		int IValueList.SelectedItemIndex
+		{
+			get { return this.selectedItemIndex; }
+		}
 		public event InitializeLayoutEventHandler InitializeLayout;
 		public event InitializeRowEventHandler InitializeRow;
 		public event EventHandler<RowSelectedEventArgs> RowSelected;

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a data grid: binds to a list (columns from its fields, one row per item, child bands from list fields) and raises its layout, row, selection, activation and error events; drawn plainly as text lines of its rows, a click activates and selects.
+// Stand-in for the vendor control library (not its code): a data grid: binds to a list (columns from its fields, one row per item, child bands from list fields) and raises its layout, row, selection, activation and error events; drawn plainly as text lines of its rows, a click activates and selects (cells, or columns by their headers).
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -67,6 +67,43 @@ namespace Infragistics.Win.UltraWinGrid
 		public event EventHandler<DoubleClickCellEventArgs> DoubleClickCell;
 		public event EventHandler<DoubleClickHeaderEventArgs> DoubleClickHeader;
 		public event EventHandler<DoubleClickRowEventArgs> DoubleClickRow;
+		public event EventHandler<BeforeSummaryDialogEventArgs> BeforeSummaryDialog;
+
+		/// <summary>The calculation manager that evaluates the grid's formulas (the stand-in only keeps it).</summary>
+		public Infragistics.Win.UltraWinCalcManager.UltraCalcManager CalcManager { get; set; }
+
+		/// <summary>Where the band or the layout allows row summaries, a column header shows a summary button at its right end.</summary>
+		private bool AllowsRowSummaries(UltraGridBand band)
+		{
+			return band.Override.AllowRowSummaries == AllowRowSummaries.True
+				|| (band.Override.AllowRowSummaries == AllowRowSummaries.Default && this.displayLayout.Override.AllowRowSummaries == AllowRowSummaries.True);
+		}
+
+		/// <summary>A left press on a column header: on its summary button raises BeforeSummaryDialog; else selects the column where the layout selects single columns (raising BeforeSelectChange, whose cancel keeps the selection, then AfterSelectChange).</summary>
+		private void OnHeaderMouseDown(Point point)
+		{
+			foreach (KeyValuePair<HeaderBase, Rectangle> bounds in this.GetHeaderBounds())
+			{
+				ColumnHeader header = bounds.Key as ColumnHeader;
+				if (header == null || !bounds.Value.Contains(point))
+					continue;
+				if (this.AllowsRowSummaries(header.Band) && point.X >= bounds.Value.Right - this.LineHeight)
+				{
+					BeforeSummaryDialogEventArgs e = new BeforeSummaryDialogEventArgs(header.Column);
+					if (this.BeforeSummaryDialog != null)
+						this.BeforeSummaryDialog(this, e);
+				}
+				else if (this.displayLayout.Override.SelectTypeCol == SelectType.Single && !(this.selected.Columns.Count == 1 && this.selected.Columns[0] == header)
+					&& !this.OnBeforeSelectChange(new BeforeSelectChangeEventArgs(typeof(ColumnHeader))))
+				{
+					this.selected.Cells.Reset();
+					this.selected.Columns.Reset();
+					this.selected.Columns.Add(header);
+				}
+				this.Invalidate();
+				return;
+			}
+		}
 
 		internal void OnAfterCellUpdate(CellEventArgs e)
 		{
@@ -92,7 +129,60 @@ namespace Infragistics.Win.UltraWinGrid
 		public UltraGridRow ActiveRow
 		{
 			get { return this.activeRow ?? (this.activeCell == null ? null : this.activeCell.Row); }
-			set { this.activeRow = value; }
+			set
+			{
+				if (value == this.ActiveRow)
+				{
+					this.activeRow = value;
+					return;
+				}
+				this.activeRow = value;
+				if (value == null)
+					return;
+				if (this.currencyManager != null && value.ParentCollection == this.rows && this.currencyManager.Position != value.Index)
+					this.currencyManager.Position = value.Index;
+				if (this.EventManager.IsEnabled(GridEventIds.AfterRowActivate) && this.AfterRowActivate != null)
+					this.AfterRowActivate(this, EventArgs.Empty);
+			}
+		}
+
+		/// <summary>Raised when another row becomes active (unless the event manager has it turned off).</summary>
+		public event EventHandler AfterRowActivate;
+		public event InitializeTemplateAddRowEventHandler InitializeTemplateAddRow;
+
+		public GridEventManager EventManager { get; } = new GridEventManager();
+
+		/// <summary>The binding context's position in the bound list: its changes activate the row there, and an activated row moves it.</summary>
+		private CurrencyManager currencyManager;
+
+		private void OnCurrencyManagerPositionChanged(object sender, EventArgs e)
+		{
+			int position = this.currencyManager.Position;
+			if (position >= 0 && position < this.rows.Count)
+				this.ActiveRow = this.rows[position];
+		}
+
+		/// <summary>Follows the binding context's position of the data source (when the grid has a binding context).</summary>
+		private void BindCurrencyManager()
+		{
+			if (this.currencyManager != null)
+				this.currencyManager.PositionChanged -= this.OnCurrencyManagerPositionChanged;
+			this.currencyManager = this.dataSource != null && this.BindingContext != null ? this.BindingContext[this.dataSource, this.dataMember ?? string.Empty] as CurrencyManager : null;
+			if (this.currencyManager != null)
+				this.currencyManager.PositionChanged += this.OnCurrencyManagerPositionChanged;
+		}
+
+		/// <summary>Where the layout offers an add row, raises InitializeTemplateAddRow for a row of no list object (its cells keep what is set).</summary>
+		private void InitializeTemplateRow()
+		{
+			AllowAddNew allowAddNew = this.displayLayout.Bands[0].Override.AllowAddNew != AllowAddNew.No ? this.displayLayout.Bands[0].Override.AllowAddNew : this.displayLayout.Override.AllowAddNew;
+			if (this.list == null || allowAddNew == AllowAddNew.No || this.InitializeTemplateAddRow == null)
+				return;
+			UltraGridRow templateRow = new UltraGridRow(this, null) { ParentCollection = this.rows };
+			foreach (UltraGridColumn column in this.displayLayout.Bands[0].Columns)
+				if (column.DefaultCellValue != null)
+					templateRow.Cells[column].Value = column.DefaultCellValue;
+			this.InitializeTemplateAddRow(this, new InitializeTemplateAddRowEventArgs(templateRow));
 		}
 
 		public string DataMember
@@ -269,7 +359,7 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			if (this.list is IBindingList)
 				((IBindingList)this.list).ListChanged -= this.OnListChanged;
-			this.list = this.dataSource == null ? null : ListBindingHelper.GetList(this.dataSource) as IList;
+			this.list = this.dataSource == null ? null : ListBindingHelper.GetList(this.dataSource, this.dataMember ?? string.Empty) as IList;
 			UltraGridBand band = this.displayLayout.Bands[0];
 			band.Columns.ClearBound();
 			this.displayLayout.Bands.RemoveChildBands();
@@ -288,6 +378,8 @@ namespace Infragistics.Win.UltraWinGrid
 			if (this.InitializeLayout != null)
 				this.InitializeLayout(this, new InitializeLayoutEventArgs(this.displayLayout));
 			this.InitializeRows(this.rows);
+			this.InitializeTemplateRow();
+			this.BindCurrencyManager();
 			this.SyncUIElement();
 			this.Invalidate();
 		}
@@ -296,6 +388,48 @@ namespace Infragistics.Win.UltraWinGrid
 		internal bool editorWantedLastKeyDown;
 
 		public event AfterHeaderExitEditModeEventHandler AfterHeaderExitEditMode;
+
+		private System.Windows.Forms.TextBox headerEditBox;
+
+		/// <summary>Puts the header into edit mode: a plain text box over the grid holds its caption; Enter or leaving the box keeps the typed caption, Escape drops it, and the layout then raises AfterHeaderExitEditMode.</summary>
+		public void EditHeader(HeaderBase header)
+		{
+			if (header == null)
+				throw new ArgumentNullException("header");
+			this.EndHeaderEdit(true);
+			this.DisplayLayout.ActiveHeader = header;
+			System.Windows.Forms.TextBox box = new System.Windows.Forms.TextBox();
+			box.Text = header.Caption;
+			box.Bounds = new System.Drawing.Rectangle(0, 0, 200, 20);
+			box.KeyDown += (s, e) =>
+			{
+				if (e.KeyCode == System.Windows.Forms.Keys.Enter)
+					this.EndHeaderEdit(true);
+				else if (e.KeyCode == System.Windows.Forms.Keys.Escape)
+					this.EndHeaderEdit(false);
+			};
+			box.Leave += (s, e) => this.EndHeaderEdit(true);
+			this.headerEditBox = box;
+			this.Controls.Add(box);
+			box.Focus();
+		}
+
+		/// <summary>Ends a header edit begun by EditHeader, keeping (commit) or dropping the typed caption.</summary>
+		internal void EndHeaderEdit(bool commit)
+		{
+			System.Windows.Forms.TextBox box = this.headerEditBox;
+			if (box == null)
+				return;
+			this.headerEditBox = null;
+			HeaderBase header = this.DisplayLayout.ActiveHeader;
+			if (commit && header != null)
+				header.Caption = box.Text;
+			this.Controls.Remove(box);
+			box.Dispose();
+			this.DisplayLayout.OnHeaderEditorAfterExitEditMode(this, EventArgs.Empty);
+			this.DisplayLayout.ActiveHeader = null;
+			this.Invalidate();
+		}
 
 		/// <summary>Raises the grid event of the id (only AfterHeaderExitEditMode is raised here).</summary>
 		internal void FireEvent(GridEventIds id, EventArgs e)
@@ -561,9 +695,12 @@ namespace Infragistics.Win.UltraWinGrid
 					Rectangle textBounds = Rectangle.Inflate(cellBounds, -3, 0);
 					if (captionRows != null)
 					{
-						e.Graphics.FillRectangle(SystemBrushes.Control, cellBounds);
+						bool headerSelected = this.selected.Columns.Contains(bounds.Key.Header);
+						e.Graphics.FillRectangle(headerSelected ? SystemBrushes.Highlight : SystemBrushes.Control, cellBounds);
 						e.Graphics.DrawRectangle(SystemPens.ControlDark, cellBounds.X, cellBounds.Y, cellBounds.Width - 1, cellBounds.Height - 1);
-						TextRenderer.DrawText(e.Graphics, bounds.Key.Header.Caption, this.Font, textBounds, SystemColors.ControlText, flags);
+						TextRenderer.DrawText(e.Graphics, bounds.Key.Header.Caption, this.Font, textBounds, headerSelected ? SystemColors.HighlightText : SystemColors.ControlText, flags);
+						if (this.AllowsRowSummaries(band))
+							TextRenderer.DrawText(e.Graphics, "\u03A3", this.Font, new Rectangle(cellBounds.Right - this.LineHeight, cellBounds.Y, this.LineHeight, cellBounds.Height), SystemColors.ControlText, flags | TextFormatFlags.HorizontalCenter);
 						continue;
 					}
 					UltraGridCell cell = row.Cells[bounds.Key];
@@ -593,7 +730,7 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
-		/// <summary>A left press on a cell makes its row and the cell active, selects the cell where its band selects single cells (raising BeforeSelectChange, whose cancel keeps the selection, then AfterSelectChange) and raises ClickCellButton for a button column.</summary>
+		/// <summary>A left press on a cell makes its row and the cell active, selects the cell where its band selects single cells (raising BeforeSelectChange, whose cancel keeps the selection, then AfterSelectChange) and raises ClickCellButton for a button column; a left press on a column header goes to OnHeaderMouseDown.</summary>
 		protected override void OnMouseDown(MouseEventArgs e)
 		{
 			this.Focus();
@@ -607,12 +744,15 @@ namespace Infragistics.Win.UltraWinGrid
 					&& !this.OnBeforeSelectChange(before))
 				{
 					this.selected.Cells.Reset();
+					this.selected.Columns.Reset();
 					this.selected.Cells.Add(cell);
 				}
 				if (cell.Column.Style == ColumnStyle.Button && this.ClickCellButton != null)
 					this.ClickCellButton(this, new CellEventArgs(cell));
 				this.Invalidate();
 			}
+			else if (e.Button == MouseButtons.Left)
+				this.OnHeaderMouseDown(e.Location);
 			base.OnMouseDown(e);
 		}
 

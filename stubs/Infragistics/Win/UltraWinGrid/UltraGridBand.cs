@@ -77,6 +77,11 @@ namespace Infragistics.Win.UltraWinGrid
 		public bool CardView { get; set; }
 		public UltraGridCardSettings CardSettings { get; } = new UltraGridCardSettings();
 
+		/// <summary>A plain stand-in: the columns keep their widths.</summary>
+		public void PerformAutoResizeColumns(bool sizeHiddenColumns, PerformAutoSizeType autoSizeType)
+		{
+		}
+
 		/// <summary>Puts HeaderVisible back to its default (false).</summary>
 		public void ResetHeaderVisible()
 		{
@@ -88,7 +93,9 @@ namespace Infragistics.Win.UltraWinGrid
 		private BandHeader header;
 		public bool HeaderVisible { get; set; }
 		public bool GroupHeadersVisible { get; set; } = true;
-		public GroupsCollection Groups { get; } = new GroupsCollection();
+		public GroupsCollection Groups { get { return this.groups ?? (this.groups = new GroupsCollection(this)); } }
+		private GroupsCollection groups;
+		public RowLayoutStyle RowLayoutStyle { get; set; }
 		public SummariesCollection Summaries { get; } = new SummariesCollection();
 		public bool AutoPreviewEnabled { get; set; }
 		public string AutoPreviewField { get; set; }

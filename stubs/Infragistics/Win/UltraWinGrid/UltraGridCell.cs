@@ -21,13 +21,13 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			get
 			{
-				if (this.Column.Property == null)
+				if (this.Column.Property == null || this.Row.ListObject == null)
 					return this.unboundValue;
 				return this.Column.Property.GetValue(this.Row.ListObject);
 			}
 			set
 			{
-				if (this.Column.Property == null)
+				if (this.Column.Property == null || this.Row.ListObject == null)
 				{
 					this.unboundValue = value;
 					this.Row.Grid.OnAfterCellUpdate(new CellEventArgs(this));

@@ -3,7 +3,7 @@ using System.ComponentModel;
 
 namespace Infragistics.Win.UltraWinGrid
 {
-	public class UltraGridColumn
+	public class UltraGridColumn : Infragistics.Win.CalcEngine.IFormulaProvider
 	{
 		private readonly ColumnHeader header = new ColumnHeader();
 
@@ -54,16 +54,19 @@ namespace Infragistics.Win.UltraWinGrid
 		public Nullable Nullable { get; set; }
 		public IValueList ValueList { get; set; }
 		public AutoCompleteMode AutoCompleteMode { get; set; }
+		public AutoSuggestFilterMode AutoSuggestFilterMode { get; set; }
 
 		/// <summary>The field of the list objects this column shows (null for an unbound column).</summary>
 		internal PropertyDescriptor Property { get; set; }
 
 		public bool Hidden { get; set; }
+		public bool HiddenWhenParentGroupCollapsed { get; set; }
 		public bool LockedWidth { get; set; }
 		public int Width { get; set; } = 100;
 		public int MinWidth { get; set; }
 		public int MaxWidth { get; set; }
 		public System.ComponentModel.Component EditorComponent { get; set; }
+		public System.Windows.Forms.Control EditorControl { get; set; }
 		public CellClickAction CellClickAction { get; set; }
 		public DefaultableBoolean FilterClearButtonVisible { get; set; }
 		public FilterOperandStyle FilterOperandStyle { get; set; }
@@ -88,8 +91,12 @@ namespace Infragistics.Win.UltraWinGrid
 		private Appearance cellAppearance;
 		public EmbeddableEditorBase Editor { get; set; }
 		public string Formula { get; set; }
+		public Activation CellActivation { get; set; }
 		public string Format { get; set; }
 		public string NullText { get; set; }
+
+		/// <summary>The value a new row's cell starts with.</summary>
+		public object DefaultCellValue { get; set; }
 		public DefaultableBoolean CellMultiLine { get; set; }
 
 		public UltraGridLayout Layout

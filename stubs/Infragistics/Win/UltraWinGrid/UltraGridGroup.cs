@@ -12,5 +12,6 @@ namespace Infragistics.Win.UltraWinGrid
 		public UltraGridBand Band { get; private set; }
 		public GroupHeader Header { get; private set; }
 		public int Width { get; set; }
+		public string Key { get; set; }
 	}
 }

@@ -20,6 +20,7 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		public AutoFitStyle AutoFitStyle { get; set; }
+		public BandExpansionIndicators BandExpansionIndicators { get; set; }
 
 		public BandsCollection Bands
 		{
@@ -43,11 +44,13 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		public Appearance Appearance { get; set; } = new Appearance();
+		public Appearance CaptionAppearance { get; set; } = new Appearance();
 		public UIElementBorderStyle BorderStyle { get; set; }
 		public DefaultableBoolean CaptionVisible { get; set; }
 		public GroupByBox GroupByBox { get; } = new GroupByBox();
 		public int MaxColScrollRegions { get; set; }
 		public int MaxRowScrollRegions { get; set; }
+		public bool UseFixedHeaders { get; set; }
 		public ScrollBounds ScrollBounds { get; set; }
 		public ScrollStyle ScrollStyle { get; set; }
 		public ViewStyleBand ViewStyleBand { get; set; }

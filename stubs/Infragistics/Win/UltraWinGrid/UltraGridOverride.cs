@@ -18,6 +18,9 @@ namespace Infragistics.Win.UltraWinGrid
 		public int CellSpacing { get; set; }
 		public Appearance GroupByRowAppearance { get; set; } = new Appearance();
 		public Appearance HeaderAppearance { get; set; } = new Appearance();
+		public AllowHeaderEditing AllowEditingBandHeaders { get; set; }
+		public AllowHeaderEditing AllowEditingColumnHeaders { get; set; }
+		public AllowHeaderEditing AllowEditingGroupHeaders { get; set; }
 		public HeaderClickAction HeaderClickAction { get; set; }
 		public HeaderStyle HeaderStyle { get; set; }
 		public Appearance RowAppearance { get; set; } = new Appearance();
@@ -32,12 +35,14 @@ namespace Infragistics.Win.UltraWinGrid
 		public FilterOperatorDefaultValue FilterOperatorDefaultValue { get; set; }
 		public SelectType SelectTypeRow { get; set; }
 		public SelectType SelectTypeCol { get; set; }
+		public AllowRowSummaries AllowRowSummaries { get; set; }
 		public TipStyle TipStyleCell { get; set; }
 		public RowSizing RowSizing { get; set; }
 		public HeaderPlacement HeaderPlacement { get; set; }
 		public AllowColSizing AllowColSizing { get; set; }
 		public AllowColMoving AllowColMoving { get; set; }
 		public SupportDataErrorInfo SupportDataErrorInfo { get; set; }
+		public int DefaultRowHeight { get; set; }
 		public Appearance RowSelectorHeaderAppearance { get; set; } = new Appearance();
 		public RowSelectorHeaderStyle RowSelectorHeaderStyle { get; set; }
 		public RowSelectorNumberStyle RowSelectorNumberStyle { get; set; }

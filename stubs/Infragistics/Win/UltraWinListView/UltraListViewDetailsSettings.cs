@@ -22,6 +22,7 @@ namespace Infragistics.Win.UltraWinListView
 		public SubItemTipStyle SubItemTipStyle { get; set; }
 		public ColumnAutoSizeMode ColumnAutoSizeMode { get; set; }
 		public AutoFitColumns AutoFitColumns { get; set; }
+		public HeaderStyle ColumnHeaderStyle { get; set; }
 		public ImageList ColumnHeaderImageList { get; set; }
 		public Size ColumnHeaderImageSize { get; set; } = new Size(16, 16);
 		public UIElementBorderStyle ColumnHeaderBorderStyle { get; set; }

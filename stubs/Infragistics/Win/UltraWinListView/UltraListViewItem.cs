@@ -22,6 +22,7 @@ namespace Infragistics.Win.UltraWinListView
 		}
 
 		public string Key { get; set; }
+		public Appearance Appearance { get; set; } = new Appearance();
 		public bool Enabled { get; set; } = true;
 		public bool Visible { get; set; } = true;
 		public DefaultableBoolean HotTracking { get; set; }

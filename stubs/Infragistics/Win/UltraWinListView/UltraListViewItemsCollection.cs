@@ -24,6 +24,12 @@ namespace Infragistics.Win.UltraWinListView
 			get { return this.items[index]; }
 		}
 
+		/// <summary>Adds an item with the key and no value yet.</summary>
+		public UltraListViewItem Add(string key)
+		{
+			return this.Add(key, null);
+		}
+
 		public UltraListViewItem Add(string key, object value)
 		{
 			UltraListViewItem item = new UltraListViewItem(value, null) { Key = key };

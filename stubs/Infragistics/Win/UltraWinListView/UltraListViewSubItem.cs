@@ -9,5 +9,14 @@ namespace Infragistics.Win.UltraWinListView
 
 		public UltraListViewItem Item { get; internal set; }
 		public UltraListViewSubItemColumn Column { get; internal set; }
+
+		private Appearance appearance;
+
+		/// <summary>The sub-item's appearance, made on first use.</summary>
+		public Appearance Appearance
+		{
+			get { return this.appearance ?? (this.appearance = new Appearance()); }
+			set { this.appearance = value; }
+		}
 	}
 }

@@ -44,6 +44,11 @@ namespace Infragistics.Win.UltraWinListView
 			this.columns.Add(column);
 		}
 
+		public void Clear()
+		{
+			this.columns.Clear();
+		}
+
 		public int IndexOf(UltraListViewSubItemColumn column)
 		{
 			return this.columns.IndexOf(column);

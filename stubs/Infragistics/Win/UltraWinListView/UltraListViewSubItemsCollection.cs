@@ -37,6 +37,18 @@ namespace Infragistics.Win.UltraWinListView
 			}
 		}
 
+		/// <summary>The sub-item of the column with the key (the item must be in a list view).</summary>
+		public UltraListViewSubItem this[string key]
+		{
+			get
+			{
+				foreach (UltraListViewSubItemColumn column in this.item.Control.SubItemColumns)
+					if (column.Key == key)
+						return this[column];
+				return null;
+			}
+		}
+
 		private int GivenValueIndex(UltraListViewSubItemColumn column)
 		{
 			object[] values = this.item.SubItemValues;

@@ -4,6 +4,7 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 	public enum EditAsType
 	{
 		UseSpecifiedMask,
-		Time
+		Time,
+		DateTime
 	}
 }

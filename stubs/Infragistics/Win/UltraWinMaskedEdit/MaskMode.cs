@@ -5,5 +5,6 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 	{
 		Raw,
 		IncludeLiterals,
+		IncludeBoth,
 	}
 }

@@ -8,12 +8,19 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 	/// <summary>Value keeps what is set and shows as the text (a time as a time); a new value raises ValueChanged.</summary>
 	public class UltraMaskedEdit : TextBox, ISupportInitialize
 	{
+		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 		private object value;
 
 		public event EventHandler ValueChanged;
 
 		public EditAsType EditAs { get; set; }
 		public int NonAutoSizeHeight { get; set; }
+		public SpinButtonDisplayStyle SpinButtonDisplayStyle { get; set; }
+		public bool SpinWrap { get; set; }
+		public object SpinIncrement { get; set; }
+		public string InputMask { get; set; }
+		public object MinValue { get; set; }
+		public object MaxValue { get; set; }
 
 		public object Value
 		{

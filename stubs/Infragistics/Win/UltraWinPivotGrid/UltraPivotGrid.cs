@@ -6,7 +6,7 @@ using Infragistics.Win.UltraWinPivotGrid.Internal;
 
 namespace Infragistics.Win.UltraWinPivotGrid
 {
-	public class UltraPivotGrid : Control, ISelectionManager
+	public class UltraPivotGrid : UltraControlBase, ISelectionManager
 	{
 		private PivotGridData data;
 		private Selection selection;
@@ -17,6 +17,12 @@ namespace Infragistics.Win.UltraWinPivotGrid
 		public event EventHandler<ColumnSortedEventArgs> ColumnSorted;
 		public event EventHandler<SelectionChangingEventArgs> SelectionChanging;
 		public event EventHandler<SelectionChangedEventArgs> SelectionChanged;
+
+		public Infragistics.Olap.OlapDataSource DataSource { get; set; }
+		public IFormatProvider FormatProvider { get; set; }
+		public bool UseServerFormat { get; set; }
+		public RowHeaderLayout RowHeaderLayout { get; set; }
+		public int RowHeaderIndentation { get; set; }
 
 		/// <summary>The rows and columns of the loaded data.</summary>
 		internal PivotGridData Data

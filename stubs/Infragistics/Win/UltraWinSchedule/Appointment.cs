@@ -17,12 +17,53 @@ namespace Infragistics.Win.UltraWinSchedule
 		public DateTime EndDateTime { get; set; }
 		public string Subject { get; set; }
 		public bool AllDayEvent { get; set; }
+		public string Description { get; set; }
+		public bool Locked { get; set; }
+		public string Location { get; set; }
+		public object Tag { get; set; }
+		public System.Drawing.Color BarColor { get; set; }
+
+		/// <summary>For an appointment made from a bound row, the row's position in the bound list; else -1.</summary>
+		public int BindingListIndex { get; internal set; } = -1;
+
+		/// <summary>For an appointment made from a bound row, the row (list object); else null.</summary>
+		public object BindingListObject { get; internal set; }
+		public Appearance Appearance { get; set; }
+
+		/// <summary>How the appointment recurs; null when it does not.</summary>
+		public AppointmentRecurrence Recurrence { get; set; }
+
+		/// <summary>For an occurrence of a recurring appointment, the appointment that recurs; else null.</summary>
+		public Appointment RecurringAppointmentRoot { get; set; }
+
+		public bool IsRecurringAppointmentRoot
+		{
+			get { return this.Recurrence != null && this.RecurringAppointmentRoot == null; }
+		}
+
+		/// <summary>Whether the occurrence was removed from its series.</summary>
+		public bool IsRemoved { get; set; }
+
+		private Reminder reminder;
+
+		/// <summary>The appointment's reminder, made on first use.</summary>
+		public Reminder Reminder
+		{
+			get { return this.reminder ?? (this.reminder = new Reminder()); }
+			set { this.reminder = value; }
+		}
+
+		/// <summary>Whether the appointment has a reminder.</summary>
+		public bool HasReminder
+		{
+			get { return this.reminder != null; }
+		}
 
 		/// <summary>The key of the owner; "" for the unassigned owner.</summary>
 		public string OwnerKey { get; set; } = string.Empty;
 
 		/// <summary>The calendar the appointment was added to.</summary>
-		internal UltraCalendarInfo CalendarInfo { get; set; }
+		public UltraCalendarInfo CalendarInfo { get; internal set; }
 
 		/// <summary>The owner of OwnerKey in the calendar (the owner set, before the appointment is added to one).</summary>
 		public Owner Owner

@@ -14,8 +14,21 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		protected override void InsertItem(int index, Appointment item)
 		{
-			item.CalendarInfo = this.calendarInfo;
+			if (this.calendarInfo != null)
+				item.CalendarInfo = this.calendarInfo;
 			base.InsertItem(index, item);
+		}
+
+		/// <summary>Adds the appointment and returns it.</summary>
+		public new Appointment Add(Appointment appointment)
+		{
+			base.Add(appointment);
+			return appointment;
+		}
+
+		public Appointment Add(System.DateTime startDateTime, System.DateTime endDateTime, string subject)
+		{
+			return this.Add(new Appointment(startDateTime, endDateTime) { Subject = subject });
 		}
 	}
 }

@@ -6,5 +6,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		NoGrouping,
 		DateWithinOwner,
 		OwnerWithinDate,
+		Grouped,
+		Overlapped,
 	}
 }

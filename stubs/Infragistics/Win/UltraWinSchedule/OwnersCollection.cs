@@ -5,8 +5,22 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public class OwnersCollection : Collection<Owner>
 	{
+		private readonly UltraCalendarInfo calendarInfo;
+
+		internal OwnersCollection(UltraCalendarInfo calendarInfo)
+		{
+			this.calendarInfo = calendarInfo;
+			this.UnassignedOwner = new Owner(string.Empty, "Unassigned") { CalendarInfo = calendarInfo };
+		}
+
 		/// <summary>The owner of the appointments that name no owner (key "").</summary>
-		public Owner UnassignedOwner { get; } = new Owner(string.Empty, "Unassigned");
+		public Owner UnassignedOwner { get; private set; }
+
+		protected override void InsertItem(int index, Owner item)
+		{
+			item.CalendarInfo = this.calendarInfo;
+			base.InsertItem(index, item);
+		}
 
 		public Owner Add(string key)
 		{
@@ -18,6 +32,15 @@ namespace Infragistics.Win.UltraWinSchedule
 			Owner owner = new Owner(key, name);
 			this.Add(owner);
 			return owner;
+		}
+
+		/// <summary>Whether an owner has the key.</summary>
+		public bool Exists(string key)
+		{
+			foreach (Owner owner in this)
+				if (owner.Key == key)
+					return true;
+			return false;
 		}
 
 		/// <summary>The owner with the key ("" gives the unassigned owner), null if none.</summary>

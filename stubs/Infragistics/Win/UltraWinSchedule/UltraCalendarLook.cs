@@ -16,5 +16,16 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		public ViewStyle ViewStyle { get; set; }
+
+		public Outlook2007ColorSchemeCollection Outlook2007ColorSchemes { get; } = new Outlook2007ColorSchemeCollection();
+
+		private Appearance selectedAppointmentAppearance;
+
+		/// <summary>The appearance of selected appointments, made on first use.</summary>
+		public Appearance SelectedAppointmentAppearance
+		{
+			get { return this.selectedAppointmentAppearance ?? (this.selectedAppointmentAppearance = new Appearance()); }
+			set { this.selectedAppointmentAppearance = value; }
+		}
 	}
 }

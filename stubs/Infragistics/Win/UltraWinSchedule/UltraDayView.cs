@@ -19,6 +19,30 @@ namespace Infragistics.Win.UltraWinSchedule
 		public int MinimumColumnWidth { get; set; }
 		public int PreferredColumnWidth { get; set; }
 		public int PreferredInViewColumnCount { get; set; }
+
+		private int updateLevel;
+
+		/// <summary>Holds back painting until the matching EndUpdate.</summary>
+		public void BeginUpdate()
+		{
+			this.updateLevel++;
+		}
+
+		public void EndUpdate()
+		{
+			if (this.updateLevel > 0 && --this.updateLevel == 0)
+				this.Invalidate();
+		}
+
+		/// <summary>The stand-in shows no columns to scroll to.</summary>
+		public void EnsureColumnInView(System.DateTime date, Owner owner, bool scrollToTop)
+		{
+		}
+
+		/// <summary>The stand-in shows no time slots to scroll to.</summary>
+		public void EnsureTimeSlotVisible(System.DateTime time, bool scrollToTop)
+		{
+		}
 		public int PreferredInViewGroupCount { get; set; }
 		public bool AutoAppointmentCreate { get; set; } = true;
 		public TimeSlotDescriptorLabelStyle TimeSlotDescriptorLabelStyle { get; set; }

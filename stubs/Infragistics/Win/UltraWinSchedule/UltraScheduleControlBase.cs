@@ -15,7 +15,14 @@ namespace Infragistics.Win.UltraWinSchedule
 			set { this.calendarInfo = value; }
 		}
 
-		public UltraCalendarLook CalendarLook { get; set; }
+		private UltraCalendarLook calendarLook;
+
+		/// <summary>The look; a control given none makes its own.</summary>
+		public UltraCalendarLook CalendarLook
+		{
+			get { return this.calendarLook ?? (this.calendarLook = new UltraCalendarLook()); }
+			set { this.calendarLook = value; }
+		}
 
 		public void BeginInit()
 		{

@@ -4,6 +4,7 @@ namespace Infragistics.Win.UltraWinSchedule
 	public enum ViewStyle
 	{
 		Default,
-		Office2010
+		Office2010,
+		Office2007
 	}
 }

@@ -7,6 +7,6 @@ namespace Infragistics.Win.UltraWinScrollBar
 		Standard,
 		Office2007,
 		Office2013,
-
+		Office2010,
 	}
 }

@@ -3,7 +3,26 @@ namespace Infragistics.Win.UltraWinTabControl
 {
 	public class UltraTab : Infragistics.Shared.SubObjectBase
 	{
+		public UltraTab()
+		{
+		}
+
+		/// <summary>A tab the designer writes (the flag is not used by the stand-in).</summary>
+		public UltraTab(bool designer)
+		{
+		}
+
 		public string Key { get; set; }
+		public string ForceApplyResources { get; set; }
+
+		/// <summary>The tab control the tab belongs to.</summary>
+		public UltraTabControl TabControl { get; internal set; }
+
+		/// <summary>The tab's position in its tab control's tabs (-1 before it is added).</summary>
+		public int Index
+		{
+			get { return this.TabControl == null ? -1 : this.TabControl.Tabs.IndexOf(this); }
+		}
 		public string Text { get; set; }
 		public UltraTabPageControl TabPage { get; set; }
 		public bool Visible { get; set; } = true;

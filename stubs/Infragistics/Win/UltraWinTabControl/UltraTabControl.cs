@@ -8,7 +8,7 @@ namespace Infragistics.Win.UltraWinTabControl
 {
 	public class UltraTabControl : UltraTabControlBase, ISupportInitialize
 	{
-		public event EventHandler<ActiveTabChangedEventArgs> ActiveTabChanged;
+		public event ActiveTabChangedEventHandler ActiveTabChanged;
 		public event EventHandler<SelectedTabChangedEventArgs> SelectedTabChanged;
 
 		private const int HeaderHeight = 22;
@@ -22,7 +22,17 @@ namespace Infragistics.Win.UltraWinTabControl
 
 		public override UltraTabsCollection Tabs { get; }
 		public UltraTabSharedControlsPage SharedControlsPage { get; set; }
+		public UIElementButtonStyle TabButtonStyle { get; set; }
+
+		/// <summary>The controls shown for every tab (they sit on the shared controls page).</summary>
+		public SharedControlsCollection SharedControls { get; } = new SharedControlsCollection();
+		public Appearance SelectedTabAppearance { get; set; } = new Appearance();
+		public Appearance ClientAreaAppearance { get; set; } = new Appearance();
 		public UltraTabControlStyle Style { get; set; }
+		public ViewStyle ViewStyle { get; set; }
+		public DefaultableBoolean ShowTabListButton { get; set; }
+		public Infragistics.Win.UltraWinTabs.ScrollButtonTypes ScrollButtonTypes { get; set; }
+		public Infragistics.Win.UltraWinTabs.TabCloseButtonLocation CloseButtonLocation { get; set; }
 		public Appearance Appearance { get; set; } = new Appearance();
 		public DefaultableInteger SpaceBeforeTabs { get; set; }
 		public Infragistics.Win.UltraWinTabs.TextOrientation TextOrientation { get; set; }

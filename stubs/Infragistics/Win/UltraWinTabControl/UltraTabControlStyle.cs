@@ -12,6 +12,9 @@ namespace Infragistics.Win.UltraWinTabControl
 		FlatThickBorder3D,
 		StateButtons,
 		ExplorerBarShowGroupHeaders,
+		OneNote,
+		Office2003,
+		ExcelFlat,
 		Office2007TransperantOnGlass,
 	}
 }

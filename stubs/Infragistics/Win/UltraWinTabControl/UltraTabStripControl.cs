@@ -10,9 +10,6 @@ namespace Infragistics.Win.UltraWinTabControl
 	{
 		private const int HeaderHeight = 22;
 
-		/// <summary>The controls shown for every tab (they sit on the shared controls page).</summary>
-		public SharedControlsCollection SharedControls { get; } = new SharedControlsCollection();
-
 		private Appearance appearance;
 
 		/// <summary>The appearance of the tabs, made on first use.</summary>

@@ -35,8 +35,15 @@ namespace Infragistics.Win.UltraWinTabControl
 			get { return this.tabs.Find(t => t.Key == key); }
 		}
 
+		public int IndexOf(UltraTab tab)
+		{
+			return this.tabs.IndexOf(tab);
+		}
+
 		public void AddRange(UltraTab[] tabs)
 		{
+			foreach (UltraTab tab in tabs)
+				tab.TabControl = this.owner;
 			this.tabs.AddRange(tabs);
 			this.owner.OnTabsChanged();
 		}

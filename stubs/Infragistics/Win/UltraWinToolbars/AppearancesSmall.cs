@@ -3,6 +3,13 @@ namespace Infragistics.Win.UltraWinToolbars
 {
 	public class AppearancesSmall
 	{
-		public Appearance Appearance { get; set; }
+		private Appearance appearance;
+
+		/// <summary>The appearance, made on first use.</summary>
+		public Appearance Appearance
+		{
+			get { return this.appearance ?? (this.appearance = new Appearance()); }
+			set { this.appearance = value; }
+		}
 	}
 }

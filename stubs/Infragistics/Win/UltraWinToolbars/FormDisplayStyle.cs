@@ -10,6 +10,7 @@ namespace Infragistics.Win.UltraWinToolbars
         StandardMdiChildrenNonMaximized,
         Aero,
         MenuButtonControlBox,
+        RoundedFixedSizeThin,
         RoundedFixedSizeThinBorder,
         DisplayApplicationCaptionAndSystemControls,
         MDI,
@@ -29,6 +30,14 @@ namespace Infragistics.Win.UltraWinToolbars
         TabsGroupCaption,
         StandardTitleBarOfMdiChildForm,
         ControlBoxOnly,
+        RoundedSlantedTabFlat,
         Custom,
+        StyleB,
+        RoundedTop,
+        RoundedCornersWithThemedBackground,
+        RibbonAndStatusbar,
+        Ribbon,
+        RoundedSize4,
+        WindowRegion,
     }
 }

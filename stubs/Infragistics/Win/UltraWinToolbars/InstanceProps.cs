@@ -4,5 +4,8 @@ namespace Infragistics.Win.UltraWinToolbars
 	public class InstanceProps
 	{
 		public bool IsFirstInGroup { get; set; }
+		public int Width { get; set; }
+		public RibbonToolSize MinimumSizeOnRibbon { get; set; }
+		public RibbonToolSize PreferredSizeOnRibbon { get; set; }
 	}
 }

@@ -13,6 +13,9 @@ namespace Infragistics.Win.UltraWinToolbars
 		}
 
 		public ApplicationMenu2010 ApplicationMenu2010 { get; private set; }
+
+		/// <summary>The tools the designer puts in the menu.</summary>
+		public ToolsCollection NonInheritedTools { get; } = new ToolsCollection();
 		public Border3DSide BorderSides { get; set; } = Border3DSide.All;
 		public UIElementBorderStyle BorderStyle { get; set; }
 

@@ -10,6 +10,7 @@ namespace Infragistics.Win.UltraWinToolbars
 		}
 
 		public Color SelectedColor { get; set; }
+		public DropDownArrowStyle DropDownArrowStyle { get; set; }
 		public Color ReplaceableColor { get; set; }
 	}
 }

@@ -8,6 +8,13 @@ namespace Infragistics.Win.UltraWinToolbars
 
 		public PopupMenuTool(string key) : base(key)
 		{
+			this.tools.OwnerTool = this;
+		}
+
+		/// <summary>Drops down the menu at the location (the manager's menu of this tool's tools).</summary>
+		public void ShowPopup(System.Drawing.Point location, System.Drawing.Rectangle exclusionRect, DropDownPosition position, System.Windows.Forms.Control owner)
+		{
+			this.ToolbarsManager.ShowPopup(this.Key, location);
 		}
 
 		public ToolsCollection Tools

@@ -10,6 +10,9 @@ namespace Infragistics.Win.UltraWinToolbars
 		public bool Enabled { get; set; } = true;
 		public object Tag { get; set; }
 		public string ToolTipText { get; set; }
+		public string ToolTipTitle { get; set; }
+		public string Category { get; set; }
+		public AppearancesLarge AppearancesLarge { get; } = new AppearancesLarge();
 		public ToolDisplayStyle DisplayStyle { get; set; }
 		public int MergeOrder { get; set; }
 		public System.Windows.Forms.Shortcut Shortcut { get; set; }

@@ -13,6 +13,9 @@ namespace Infragistics.Win.UltraWinToolbars
 
 		public string Key { get; private set; }
 
+		/// <summary>The manager whose tools hold this tool.</summary>
+		public UltraToolbarsManager ToolbarsManager { get; internal set; }
+
 		public SharedProps SharedProps
 		{
 			get { return this.sharedProps; }

@@ -6,5 +6,6 @@ namespace Infragistics.Win.UltraWinToolbars
 		Default,
 		Office2003,
 		Office2007,
+		Office2010,
 	}
 }

@@ -7,6 +7,41 @@ namespace Infragistics.Win.UltraWinToolbars
 	public class ToolsCollection : IEnumerable<ToolBase>
 	{
 		private readonly List<ToolBase> tools = new List<ToolBase>();
+		private readonly UltraToolbarsManager manager;
+
+		public ToolsCollection()
+		{
+		}
+
+		/// <summary>The manager's own tools: a tool added here belongs to the manager.</summary>
+		internal ToolsCollection(UltraToolbarsManager manager)
+		{
+			this.manager = manager;
+		}
+
+		/// <summary>The tool (a popup menu) whose tools these are.</summary>
+		internal ToolBase OwnerTool { get; set; }
+
+		/// <summary>The manager whose tools AddTool finds by key (for the tools of ribbon groups and menus).</summary>
+		internal UltraToolbarsManager LookupManager { get; set; }
+
+		private UltraToolbarsManager RootManager
+		{
+			get { return this.manager ?? this.LookupManager ?? (this.OwnerTool != null ? this.OwnerTool.ToolbarsManager : null); }
+		}
+
+		/// <summary>Adds the manager's tool of the key and returns it.</summary>
+		public ToolBase AddTool(string key)
+		{
+			ToolBase tool = this.RootManager.Tools[key];
+			this.tools.Add(tool);
+			return tool;
+		}
+
+		public void Clear()
+		{
+			this.tools.Clear();
+		}
 
 		public int Count
 		{
@@ -36,12 +71,22 @@ namespace Infragistics.Win.UltraWinToolbars
 
 		public void Add(ToolBase tool)
 		{
+			if (this.manager != null)
+				tool.ToolbarsManager = this.manager;
 			this.tools.Add(tool);
 		}
 
 		public void AddRange(ToolBase[] tools)
 		{
-			this.tools.AddRange(tools);
+			foreach (ToolBase tool in tools)
+				this.Add(tool);
+		}
+
+		/// <summary>Adds the manager's tools of the keys (the owner tool must be in a manager).</summary>
+		public void AddToolRange(string[] keys)
+		{
+			foreach (string key in keys)
+				this.tools.Add(this.RootManager.Tools[key]);
 		}
 
 		public IEnumerator<ToolBase> GetEnumerator()

@@ -6,26 +6,36 @@ using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinToolbars
 {
-	public class UltraToolbarsManager : Component, ISupportInitialize
+	public class UltraToolbarsManager : Component, ISupportInitialize, IPopupItemProvider
 	{
-		private readonly ToolsCollection tools = new ToolsCollection();
-		private readonly RibbonSettings ribbon = new RibbonSettings();
+		private readonly RootToolsCollection tools;
+		private readonly Ribbon ribbon;
 		private readonly UltraToolbarsCollection toolbars = new UltraToolbarsCollection();
 
 		public event BeforeToolDropdownEventHandler BeforeToolDropdown;
 		public event ToolClickEventHandler ToolClick;
+		public event ToolEventHandler ToolValueChanged;
+
+		/// <summary>Raised when a tool's value changes (a combo box tool's chosen item).</summary>
+		internal void RaiseToolValueChanged(ToolBase tool)
+		{
+			if (this.ToolValueChanged != null)
+				this.ToolValueChanged(this, new ToolEventArgs(tool));
+		}
 
 		public UltraToolbarsManager()
 		{
+			this.tools = new RootToolsCollection(this);
+			this.ribbon = new Ribbon(this);
 		}
 
-		public UltraToolbarsManager(IContainer container)
+		public UltraToolbarsManager(IContainer container) : this()
 		{
 			if (container != null)
 				container.Add(this);
 		}
 
-		public ToolsCollection Tools
+		public RootToolsCollection Tools
 		{
 			get { return this.tools; }
 		}
@@ -35,7 +45,7 @@ namespace Infragistics.Win.UltraWinToolbars
 			get { return this.toolbars; }
 		}
 
-		public RibbonSettings Ribbon
+		public Ribbon Ribbon
 		{
 			get { return this.ribbon; }
 		}
@@ -46,6 +56,7 @@ namespace Infragistics.Win.UltraWinToolbars
 		public FormDisplayStyle FormDisplayStyle { get; set; }
 		public int ShowFullMenusDelay { get; set; }
 		public ToolbarStyle Style { get; set; }
+		public bool Office2007UICompatibility { get; set; } = true;
 		public IUIElementCreationFilter CreationFilter { get; set; }
 		public IUIElementDrawFilter DrawFilter { get; set; }
 		public Size ImageSizeSmall { get; set; }
@@ -86,6 +97,14 @@ namespace Infragistics.Win.UltraWinToolbars
 			ContextMenuStrip menu = new ContextMenuStrip();
 			if (this.FillMenu(menu, popupMenuKey))
 				menu.Show(control, new Point(0, control.Height));
+		}
+
+		/// <summary>Drops down the popup menu tool with the given key at the screen location.</summary>
+		internal void ShowPopup(string popupMenuKey, Point screenLocation)
+		{
+			ContextMenuStrip menu = new ContextMenuStrip();
+			if (this.FillMenu(menu, popupMenuKey))
+				menu.Show(screenLocation);
 		}
 
 		// Raises BeforeToolDropdown; unless cancelled, fills the menu with the popup's tools as the

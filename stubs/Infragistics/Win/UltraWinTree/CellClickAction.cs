@@ -3,6 +3,7 @@ namespace Infragistics.Win.UltraWinTree
 {
 	public enum CellClickAction
 	{
-		Default
+		Default,
+		EditCell
 	}
 }

@@ -112,6 +112,10 @@ namespace Infragistics.Win.UltraWinTree
 
 		private UltraTreeColumnSettings columnSettings;
 
+		/// <summary>Kept as set (the stand-in builds no nodes from the data).</summary>
+		public object DataSource { get; set; }
+		public string DataMember { get; set; }
+
 		public UltraTreeColumnSettings ColumnSettings
 		{
 			get { return this.columnSettings ?? (this.columnSettings = new UltraTreeColumnSettings(this)); }

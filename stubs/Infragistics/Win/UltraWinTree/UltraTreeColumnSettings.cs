@@ -11,6 +11,9 @@ namespace Infragistics.Win.UltraWinTree
 			this.rootColumnSet.Control = tree;
 		}
 
+		/// <summary>The column sets the designer or the code adds.</summary>
+		public UltraTreeColumnSetsCollection ColumnSets { get; } = new UltraTreeColumnSetsCollection();
+
 		/// <summary>The columns of the nodes that no other column set is given.</summary>
 		public UltraTreeColumnSet RootColumnSet
 		{

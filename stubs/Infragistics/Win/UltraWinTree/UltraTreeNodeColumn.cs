@@ -22,6 +22,8 @@ namespace Infragistics.Win.UltraWinTree
 
 		public string Key { get; set; }
 		public string Text { get; set; }
+		public ButtonDisplayStyle ButtonDisplayStyle { get; set; }
+		public System.ComponentModel.Component EditorComponent { get; set; }
 		public bool Visible { get; set; } = true;
 		public Type DataType { get; set; }
 		public System.Collections.IComparer SortComparer { get; set; }

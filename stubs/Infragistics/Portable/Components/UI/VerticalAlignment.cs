@@ -3,6 +3,8 @@ namespace Infragistics.Portable.Components.UI
 {
     public enum VerticalAlignment
     {
-        Center
+        Center,
+        Top,
+        Bottom
     }
 }

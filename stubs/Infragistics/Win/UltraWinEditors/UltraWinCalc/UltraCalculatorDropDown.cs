@@ -8,6 +8,9 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 	{
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 
+		/// <summary>The calculator's buttons.</summary>
+		public CalculatorButtonsCollection Buttons { get; } = new CalculatorButtonsCollection();
+
 		void ISupportInitialize.BeginInit()
 		{
 		}

@@ -1,0 +1,53 @@
+Option Strict On
+Option Explicit On
+
+Namespace My.Resources
+
+    '''<summary>
+    '''  A strongly-typed resource class, for looking up localized strings, etc.
+    '''</summary>
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Private resourceCulture As Global.System.Globalization.CultureInfo
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    resourceMan = New Global.System.Resources.ResourceManager("ExportValueListToExcel.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set
+                resourceCulture = value
+            End Set
+        End Property
+
+        Friend ReadOnly Property UltraTextEditor_FilePath() As String
+            Get
+                Return ResourceManager.GetString("UltraTextEditor_FilePath", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Message_Exported() As String
+            Get
+                Return ResourceManager.GetString("Message_Exported", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Message_Failed() As String
+            Get
+                Return ResourceManager.GetString("Message_Failed", resourceCulture)
+            End Get
+        End Property
+
+    End Module
+End Namespace

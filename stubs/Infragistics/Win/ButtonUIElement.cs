@@ -1,0 +1,11 @@
+// Stand-in for the vendor control library (not its code): a push button element with a text.
+namespace Infragistics.Win
+{
+	public class ButtonUIElement : ButtonWithTextUIElementBase
+	{
+		public ButtonUIElement(UIElement parent)
+			: base(parent)
+		{
+		}
+	}
+}

@@ -1,0 +1,10 @@
+// Stand-in for the vendor control library (not its code): the kind of series a category chart draws.
+namespace Infragistics.Win.DataVisualization
+{
+    public enum CategoryChartType
+    {
+        Line,
+        Area,
+        Column
+    }
+}

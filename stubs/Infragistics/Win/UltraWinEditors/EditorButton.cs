@@ -1,0 +1,9 @@
+// Stand-in for the vendor control library (not its code): a push button an editor shows beside its text.
+namespace Infragistics.Win.UltraWinEditors
+{
+	public class EditorButton : EditorButtonBase
+	{
+		public Appearance Appearance { get; set; }
+		public int Width { get; set; }
+	}
+}

@@ -1,0 +1,66 @@
+// Stand-in for the vendor control library (not its code): a drop-down list of the system's time zones (starts on the local one).
+using System;
+using System.ComponentModel;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinEditors
+{
+	public class UltraTimeZoneEditor : ComboBox, ISupportInitialize
+	{
+		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
+		private readonly TimeZoneEditor editor = new TimeZoneEditor();
+
+		public UltraTimeZoneEditor()
+		{
+			this.DropDownStyle = ComboBoxStyle.DropDownList;
+			foreach (TimeZoneInfo zone in this.editor.TimeZones)
+				this.Items.Add(zone);
+			this.SelectedItem = this.editor.Local;
+		}
+
+		/// <summary>Raised when another time zone is chosen.</summary>
+		public event EventHandler SelectionChanged;
+
+		public EmbeddableEditorBase Editor
+		{
+			get { return this.editor; }
+		}
+
+		/// <summary>The chosen time zone.</summary>
+		public object Value
+		{
+			get { return this.SelectedItem; }
+			set { this.SelectedItem = value; }
+		}
+
+		/// <summary>Setting the text chooses the time zone of that display name.</summary>
+		public override string Text
+		{
+			get { return base.Text; }
+			set
+			{
+				foreach (TimeZoneInfo zone in this.editor.TimeZones)
+					if (zone.DisplayName == value)
+					{
+						this.SelectedItem = zone;
+						return;
+					}
+			}
+		}
+
+		protected override void OnSelectedIndexChanged(EventArgs e)
+		{
+			base.OnSelectedIndexChanged(e);
+			if (this.SelectionChanged != null)
+				this.SelectionChanged(this, e);
+		}
+
+		public void BeginInit()
+		{
+		}
+
+		public void EndInit()
+		{
+		}
+	}
+}

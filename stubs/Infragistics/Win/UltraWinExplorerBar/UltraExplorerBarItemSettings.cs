@@ -1,0 +1,10 @@
+// Stand-in for the vendor control library (not its code): the settings of explorer bar items.
+namespace Infragistics.Win.UltraWinExplorerBar
+{
+	public class UltraExplorerBarItemSettings
+	{
+		public ItemStyle Style { get; set; }
+		public ItemAppearances AppearancesSmall { get; } = new ItemAppearances();
+		public ItemAppearances AppearancesLarge { get; } = new ItemAppearances();
+	}
+}

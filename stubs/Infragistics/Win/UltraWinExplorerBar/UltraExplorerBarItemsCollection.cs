@@ -1,0 +1,48 @@
+// Stand-in for the vendor control library (not its code): the items of an explorer bar group.
+using System.Collections.ObjectModel;
+
+namespace Infragistics.Win.UltraWinExplorerBar
+{
+	public class UltraExplorerBarItemsCollection : Collection<UltraExplorerBarItem>
+	{
+		/// <summary>The group whose items these are.</summary>
+		internal UltraExplorerBarGroup Group { get; set; }
+
+		protected override void InsertItem(int index, UltraExplorerBarItem item)
+		{
+			item.Group = this.Group;
+			base.InsertItem(index, item);
+		}
+
+		/// <summary>Adds a new item (ItemAdding can cancel it; ItemAdded follows); null when cancelled.</summary>
+		public UltraExplorerBarItem Add()
+		{
+			UltraExplorerBarItem item = new UltraExplorerBarItem { Text = "New Item" };
+			UltraExplorerBar bar = this.Group == null ? null : this.Group.Bar;
+			if (bar != null && !bar.OnItemAdding(item))
+				return null;
+			this.Add(item);
+			if (bar != null)
+				bar.OnItemAdded(item);
+			return item;
+		}
+
+		/// <summary>Removes the item at the index (ItemRemoving can cancel it; ItemRemoved follows).</summary>
+		public new void RemoveAt(int index)
+		{
+			UltraExplorerBarItem item = this[index];
+			UltraExplorerBar bar = this.Group == null ? null : this.Group.Bar;
+			if (bar != null && !bar.OnItemRemoving(item))
+				return;
+			base.RemoveAt(index);
+			if (bar != null)
+				bar.OnItemRemoved(item);
+		}
+
+		public void AddRange(UltraExplorerBarItem[] items)
+		{
+			foreach (UltraExplorerBarItem item in items)
+				this.Add(item);
+		}
+	}
+}

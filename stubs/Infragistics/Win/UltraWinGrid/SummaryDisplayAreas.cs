@@ -1,0 +1,12 @@
+// Stand-in for the vendor control library (not its code): where a summary's value is shown.
+using System;
+
+namespace Infragistics.Win.UltraWinGrid
+{
+	[Flags]
+	public enum SummaryDisplayAreas
+	{
+		None = 0,
+		Top = 1
+	}
+}

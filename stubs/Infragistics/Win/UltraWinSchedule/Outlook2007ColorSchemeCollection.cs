@@ -1,0 +1,18 @@
+// Stand-in for the vendor control library (not its code): the Outlook 2007 color schemes of a calendar look.
+using System.Drawing;
+
+namespace Infragistics.Win.UltraWinSchedule
+{
+	public class Outlook2007ColorSchemeCollection
+	{
+		/// <summary>The scheme used where no owner has its own.</summary>
+		public Outlook2007ColorScheme DefaultScheme { get; } = new Outlook2007ColorScheme(Color.Empty);
+
+		/// <summary>The base colors a scheme can be built on.</summary>
+		public Color[] SupportedColors { get; } =
+		{
+			Color.FromArgb(141, 174, 217), Color.FromArgb(151, 194, 127), Color.FromArgb(229, 128, 130), Color.FromArgb(196, 196, 196),
+			Color.FromArgb(237, 187, 99), Color.FromArgb(171, 146, 208), Color.FromArgb(106, 183, 189), Color.FromArgb(224, 154, 186)
+		};
+	}
+}

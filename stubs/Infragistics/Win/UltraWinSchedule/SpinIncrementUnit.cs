@@ -1,0 +1,11 @@
+// Stand-in for the vendor control library (not its code): the unit a calendar combo's spin buttons step by.
+namespace Infragistics.Win.UltraWinSchedule
+{
+	public enum SpinIncrementUnit
+	{
+		Days,
+		Weeks,
+		Months,
+		Years
+	}
+}

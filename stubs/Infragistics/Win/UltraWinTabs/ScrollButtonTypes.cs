@@ -1,0 +1,16 @@
+// Stand-in for the vendor control library (not its code): the ScrollButtonTypes enumeration (which scroll buttons a tab area shows).
+using System;
+
+namespace Infragistics.Win.UltraWinTabs
+{
+	[Flags]
+	public enum ScrollButtonTypes
+	{
+		None = 0,
+		NextPrevious = 1,
+		FirstLast = 2,
+		NextPagePreviousPage = 4,
+		Thumb = 8,
+		Default = 16
+	}
+}

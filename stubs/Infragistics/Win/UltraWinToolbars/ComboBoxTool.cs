@@ -1,0 +1,38 @@
+// Stand-in for the vendor control library (not its code): a tool with a drop-down list of values; choosing one raises the manager's ToolValueChanged.
+namespace Infragistics.Win.UltraWinToolbars
+{
+	public class ComboBoxTool : ToolBase
+	{
+		private int selectedIndex = -1;
+
+		public ComboBoxTool(string key) : base(key)
+		{
+		}
+
+		public ValueList ValueList { get; set; }
+
+		/// <summary>The index of the chosen item (-1 for none); a change raises the manager's ToolValueChanged.</summary>
+		public int SelectedIndex
+		{
+			get { return this.selectedIndex; }
+			set
+			{
+				if (value == this.selectedIndex)
+					return;
+				this.selectedIndex = value;
+				if (this.ToolbarsManager != null)
+					this.ToolbarsManager.RaiseToolValueChanged(this);
+			}
+		}
+
+		/// <summary>The data value of the chosen item, null for none.</summary>
+		public object Value
+		{
+			get
+			{
+				return this.ValueList != null && this.selectedIndex >= 0 && this.selectedIndex < this.ValueList.ValueListItems.Count
+					? this.ValueList.ValueListItems[this.selectedIndex].DataValue : null;
+			}
+		}
+	}
+}

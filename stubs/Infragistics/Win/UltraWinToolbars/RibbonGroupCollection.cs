@@ -1,0 +1,44 @@
+// Stand-in for the vendor control library (not its code): the groups of a ribbon tab.
+using System.Collections.ObjectModel;
+
+namespace Infragistics.Win.UltraWinToolbars
+{
+	public class RibbonGroupCollection : Collection<RibbonGroup>
+	{
+		private UltraToolbarsManager manager;
+
+		internal RibbonGroupCollection(UltraToolbarsManager manager)
+		{
+			this.manager = manager;
+		}
+
+		/// <summary>Adds the designer's groups; their tools look their manager's tools up.</summary>
+		public void AddRange(RibbonGroup[] groups)
+		{
+			foreach (RibbonGroup group in groups)
+			{
+				group.Tools.LookupManager = this.manager;
+				this.Add(group);
+			}
+		}
+
+		/// <summary>The manager of the tab the groups belong to, handed on to their tools.</summary>
+		internal UltraToolbarsManager Manager
+		{
+			get { return this.manager; }
+			set
+			{
+				this.manager = value;
+				foreach (RibbonGroup group in this)
+					group.Tools.LookupManager = value;
+			}
+		}
+
+		public RibbonGroup Add(string key)
+		{
+			RibbonGroup group = new RibbonGroup(key, this.manager);
+			this.Add(group);
+			return group;
+		}
+	}
+}

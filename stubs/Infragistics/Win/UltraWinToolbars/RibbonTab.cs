@@ -1,0 +1,23 @@
+// Stand-in for the vendor control library (not its code): a tab of a ribbon with its groups.
+namespace Infragistics.Win.UltraWinToolbars
+{
+	public class RibbonTab
+	{
+		/// <summary>A tab the designer makes; it joins a manager when added to a ribbon's tabs.</summary>
+		public RibbonTab(string key)
+			: this(key, null)
+		{
+		}
+
+		internal RibbonTab(string key, UltraToolbarsManager manager)
+		{
+			this.Key = key;
+			this.Groups = new RibbonGroupCollection(manager);
+		}
+
+		public string Key { get; private set; }
+		public string Caption { get; set; }
+		public string ContextualTabGroupKey { get; set; }
+		public RibbonGroupCollection Groups { get; private set; }
+	}
+}

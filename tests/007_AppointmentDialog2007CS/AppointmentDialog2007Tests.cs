@@ -1,0 +1,229 @@
+using System;
+using System.Linq;
+using System.Reflection;
+using System.Windows.Forms;
+using AppointmentDialog2007_CS;
+using Infragistics.Win.Misc;
+using Infragistics.Win.UltraWinEditors;
+using Infragistics.Win.UltraWinListView;
+using Infragistics.Win.UltraWinSchedule;
+using Infragistics.Win.UltraWinToolbars;
+using Xunit;
+
+namespace AppointmentDialog2007CS.Tests
+{
+    /// <summary>
+    /// The test app's day view opens the calendar's appointment dialog for an appointment (a double click); the
+    /// tests open it the same way, through the calendar, and click the dialog's tools as the ribbon would.
+    /// </summary>
+    public class AppointmentDialog2007Tests : IDisposable
+    {
+        private const BindingFlags Instance = BindingFlags.Instance | BindingFlags.NonPublic;
+        private readonly frmTestApp app = new frmTestApp();
+        private readonly UltraCalendarInfo calendar;
+        private readonly Appointment appointment;
+
+        public AppointmentDialog2007Tests()
+        {
+            this.app.Show();
+            this.calendar = ((UltraDayView)this.app.Controls.Find("ultraDayView1", true).Single()).CalendarInfo;
+            this.appointment = this.calendar.Appointments[0];
+        }
+
+        public void Dispose()
+        {
+            foreach (Form form in Application.OpenForms.Cast<Form>().ToList())
+                form.Dispose();
+        }
+
+        private AppointmentDialog2007 Open()
+        {
+            this.calendar.DisplayAppointmentDialog(this.appointment);
+            return Application.OpenForms.OfType<AppointmentDialog2007>().Single();
+        }
+
+        private static T Find<T>(Form form, string name) where T : Control
+        {
+            return (T)form.Controls.Find(name, true).Single();
+        }
+
+        private static UltraToolbarsManager Toolbars(AppointmentDialog2007 dialog)
+        {
+            return (UltraToolbarsManager)typeof(AppointmentDialog2007).GetField("ultraToolbarsManager1", Instance).GetValue(dialog);
+        }
+
+        private static void Click(AppointmentDialog2007 dialog, string toolKey)
+        {
+            UltraToolbarsManager manager = Toolbars(dialog);
+            typeof(UltraToolbarsManager).GetMethod("ClickTool", Instance).Invoke(manager, new object[] { manager.Tools[toolKey] });
+        }
+
+        [Fact]
+        public void Load_AddsTheSampleAppointment_ForRecurringAppointments()
+        {
+            Assert.Equal("Double-click me", this.appointment.Subject);
+            Assert.Equal(DateTime.Today.AddHours(9), this.appointment.StartDateTime);
+            Assert.Equal(DateTime.Today.AddHours(10), this.appointment.EndDateTime);
+            Assert.True(this.calendar.AllowRecurringAppointments);
+            Assert.Contains(Environment.NewLine + Environment.NewLine, Find<UltraLabel>(this.app, "lblDescription").Text);
+        }
+
+        [Fact]
+        public void OpeningAnAppointment_ShowsTheRibbonDialog_FilledFromIt()
+        {
+            AppointmentDialog2007 dialog = this.Open();
+
+            Assert.Equal("Double-click me - Appointment", dialog.Text);
+            Assert.Equal("Double-click me", Find<UltraTextEditor>(dialog, "txtSubject").Text);
+            Assert.Equal(DateTime.Today, Find<UltraCalendarCombo>(dialog, "dtpStartTime").Value);
+            Assert.Equal(DateTime.Today.AddHours(9).ToString(System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortTimePattern.Replace("ss", "")),
+                Find<UltraComboEditor>(dialog, "cboStartTime").Text);
+            Ribbon ribbon = Toolbars(dialog).Ribbon;
+            Assert.Equal(new[] { "Event_Actions", "Event_Show", "Event_Options", "Event_Proofing" }, ribbon.Tabs[0].Groups.Select(g => g.Key));
+            Assert.Equal(25, ((ComboBoxTool)Toolbars(dialog).Tools["Event_Options_Reminder"]).ValueList.ValueListItems.Count);
+        }
+
+        [Fact]
+        public void SaveAndClose_WritesSubjectLocationReminderAndCategory_IntoTheAppointment()
+        {
+            AppointmentDialog2007 dialog = this.Open();
+            bool changed = false;
+            dialog.AppointmentChanged += (s, e) => changed = e.Appointment == this.appointment;
+            Find<UltraTextEditor>(dialog, "txtSubject").Text = "Band practice";
+            Find<UltraComboEditor>(dialog, "cboLocation").Text = "Garage";
+            ((ComboBoxTool)Toolbars(dialog).Tools["Event_Options_Reminder"]).SelectedIndex = 4;
+            Click(dialog, "AppointmentCategory_Red");
+
+            Click(dialog, "Event_Actions_Save");
+
+            Assert.True(dialog.IsDisposed);
+            Assert.True(changed);
+            Assert.Equal("Band practice", this.appointment.Subject);
+            Assert.Equal("Garage", this.appointment.Location);
+            Assert.True(this.appointment.Reminder.Enabled);
+            Assert.Equal(15, this.appointment.Reminder.DisplayInterval);
+            var info = (ExtendedAppointmentInfo)this.appointment.Tag;
+            Assert.Equal("Red", info.Category.Name);
+            Assert.Same(info.Category.Appearance, this.appointment.Appearance);
+        }
+
+        [Fact]
+        public void SchedulingView_ListsTheCalendarsAppointments()
+        {
+            AppointmentDialog2007 dialog = this.Open();
+
+            Click(dialog, "Event_Show_Scheduling");
+
+            Assert.Equal(AppointmentDialog2007View.Scheduling, dialog.View);
+            Assert.False(Find<Panel>(dialog, "pnlAppointment").Visible);
+            UltraListView list = Find<UltraListView>(dialog, "lvwScheduling");
+            Assert.Equal("Double-click me", list.Items.Single().Value);
+            Assert.Equal(new[] { "StartDateTime", "EndDateTime", "Category" }, list.SubItemColumns.Select(c => c.Key));
+
+            Click(dialog, "Event_Show_Appointment");
+            Assert.True(Find<Panel>(dialog, "pnlAppointment").Visible);
+        }
+
+        [Fact]
+        public void TimeZonesTool_HidesAndShowsTheTimeZoneEditors()
+        {
+            AppointmentDialog2007 dialog = this.Open();
+            UltraTimeZoneEditor start = Find<UltraTimeZoneEditor>(dialog, "cboTimeZoneStart");
+            Assert.True(dialog.TimeZonesVisible);
+
+            // The tool starts unchecked while the editors show, so the first click only checks it.
+            Click(dialog, "Event_Options_TimeZones");
+            Assert.True(start.Visible);
+            Click(dialog, "Event_Options_TimeZones");
+            Assert.False(dialog.TimeZonesVisible);
+            Assert.False(start.Visible);
+
+            Click(dialog, "Event_Options_TimeZones");
+            Assert.True(start.Visible);
+        }
+
+        [Fact]
+        public void Recurrence_FromTheRecurrenceDialog_LocksTheTimesAndDescribesTheAppointment()
+        {
+            AppointmentDialog2007 dialog = this.Open();
+            var closer = new Timer { Interval = 50 };
+            closer.Tick += (s, e) =>
+            {
+                RecurrenceDialog2007 recurrenceDialog = Application.OpenForms.OfType<RecurrenceDialog2007>().FirstOrDefault();
+                if (recurrenceDialog == null)
+                    return;
+                recurrenceDialog.Controls.OfType<TextBox>().Single().Text = "Every Monday";
+                recurrenceDialog.Controls.OfType<FlowLayoutPanel>().Single().Controls.OfType<Button>().First(b => b.Text == "OK").PerformClick();
+            };
+            closer.Start();
+            try
+            {
+                Click(dialog, "Event_Options_Recurrence");
+            }
+            finally
+            {
+                closer.Dispose();
+            }
+
+            Assert.Equal("Every Monday", dialog.Recurrence.Description);
+            Click(dialog, "Event_Actions_Save");
+            Assert.Equal("Every Monday", this.appointment.Recurrence.Description);
+        }
+
+        [Fact]
+        public void Delete_RemovesTheAppointmentFromTheCalendar()
+        {
+            AppointmentDialog2007 dialog = this.Open();
+
+            Click(dialog, "AppMenu_Delete");
+
+            Assert.Empty(this.calendar.Appointments);
+            Assert.True(dialog.IsDisposed);
+        }
+
+        [Fact]
+        public void EnteringANewLocation_AddsItToTheLocationList()
+        {
+            AppointmentDialog2007 dialog = this.Open();
+            UltraComboEditor location = Find<UltraComboEditor>(dialog, "cboLocation");
+            int before = location.Items.Count;
+            location.Text = "Room " + Guid.NewGuid().ToString("N");
+
+            typeof(Control).GetMethod("OnKeyDown", Instance).Invoke(location, new object[] { new KeyEventArgs(Keys.Return) });
+
+            Assert.Equal(Math.Min(before + 1, 5), location.Items.Count);
+            Assert.Equal(location.Text, location.Items[location.Items.Count - 1].DisplayText);
+        }
+
+        [Fact]
+        public void AnInvalidTime_IsRefusedWithAWarning()
+        {
+            AppointmentDialog2007 dialog = this.Open();
+            UltraComboEditor startTime = Find<UltraComboEditor>(dialog, "cboStartTime");
+            startTime.Text = "not a time";
+            string warning = null;
+            var closer = new Timer { Interval = 50 };
+            closer.Tick += (s, e) =>
+            {
+                foreach (Form open in Application.OpenForms.Cast<Form>().Where(f => f != this.app && !(f is AppointmentDialog2007)).ToList())
+                {
+                    warning = open.Text;
+                    open.Close();
+                }
+            };
+            var validating = new System.ComponentModel.CancelEventArgs();
+            closer.Start();
+            try
+            {
+                typeof(Control).GetMethod("OnValidating", Instance).Invoke(startTime, new object[] { validating });
+            }
+            finally
+            {
+                closer.Dispose();
+            }
+
+            Assert.True(validating.Cancel);
+            Assert.Equal("Appointment", warning);
+        }
+    }
+}

@@ -1,0 +1,161 @@
+using System;
+using System.Data;
+using System.Drawing;
+using System.Linq;
+using System.Reflection;
+using System.Windows.Forms;
+using DataBinding_CS;
+using Infragistics.Win.UltraWinGrid;
+using Infragistics.Win.UltraWinSchedule;
+using Xunit;
+
+// The forms of the tests share WinForms state: the tests run one at a time.
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
+
+namespace DataBindingCS.Tests
+{
+    public class Form1Tests : IDisposable
+    {
+        private readonly Form1 form = new Form1();
+
+        public Form1Tests()
+        {
+            this.form.Show();
+            Application.DoEvents();
+        }
+
+        public void Dispose()
+        {
+            this.form.Close();
+        }
+
+        private T Field<T>(string name)
+        {
+            return (T)typeof(Form1).GetField(name, BindingFlags.Instance | BindingFlags.NonPublic).GetValue(this.form);
+        }
+
+        private UltraCalendarInfo Calendar
+        {
+            get { return this.Field<UltraCalendarInfo>("ultraCalendarInfo1"); }
+        }
+
+        private UltraGrid Appointments
+        {
+            get { return this.Field<UltraGrid>("AppointmentGrid"); }
+        }
+
+        /// <summary>Runs the action and answers the message box it shows with the button of the text; returns the box's text.</summary>
+        private static string AnswerMessageBoxOf(Action action, string button)
+        {
+            string text = null;
+            EventHandler answer = null;
+            answer = (s, e) =>
+            {
+                Form box = Application.OpenForms.Cast<Form>().FirstOrDefault(f => f.GetType().Name == "MessageBoxForm");
+                if (box == null || !box.Visible)
+                    return;
+                Application.Idle -= answer;
+                text = (string)box.GetType().GetField("msgbox_text", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(box);
+                box.Controls.OfType<Button>().First(b => b.Text.Replace("&", "") == button).PerformClick();
+            };
+            Application.Idle += answer;
+            try
+            {
+                action();
+            }
+            finally
+            {
+                Application.Idle -= answer;
+            }
+            return text;
+        }
+
+        [Fact]
+        public void Load_BindsTheCalendarAndTheGridsToTheScheduleData()
+        {
+            Assert.Equal(26, this.Calendar.Owners.Count);
+            Assert.Equal("Zach", this.Calendar.Owners["Zach"].Name);
+            Assert.Equal(200, this.Calendar.Appointments.Count);
+            Assert.Equal(Color.Yellow, this.Calendar.Appointments[150].BarColor);
+            Assert.Equal(Color.Green, this.Calendar.Appointments[0].BarColor);
+            Assert.Equal(200, this.Appointments.Rows.Count);
+        }
+
+        [Fact]
+        public void GridLayouts_OfferTemplateRowsAndTheOwnersDropDown()
+        {
+            Assert.Equal(AllowAddNew.TemplateOnBottom, this.Appointments.DisplayLayout.Override.AllowAddNew);
+            ColumnsCollection columns = this.Appointments.DisplayLayout.Bands[0].Columns;
+            Assert.Same(this.Field<UltraDropDown>("OwnersDropDown"), columns["OwnerKey"].ValueList);
+            Assert.Equal(Infragistics.Win.UltraWinGrid.ColumnStyle.DropDown, columns["OwnerKey"].Style);
+            Assert.IsType<UltraCalendarCombo>(columns["EndDateTime"].EditorControl);
+        }
+
+        [Fact]
+        public void OwnersTemplateRow_GetsANewOwnerKey()
+        {
+            UltraGrid owners = this.Field<UltraGrid>("OwnersGrid");
+            UltraGridRow template = null;
+            owners.InitializeTemplateAddRow += (s, e) => template = e.TemplateAddRow;
+            owners.SetDataBinding(this.Field<DataSet>("scheduleData"), "Owners");
+            Assert.Equal(global::DataBinding_CS.Properties.Resources.Owner + "1", template.Cells["Key"].Value);
+        }
+
+        [Fact]
+        public void ActivatingAnAppointmentRow_SelectsItsAppointment()
+        {
+            this.Appointments.ActiveRow = this.Appointments.Rows[120];
+            Assert.Equal(120, this.Calendar.SelectedAppointments.Single().BindingListIndex);
+        }
+
+        [Fact]
+        public void SelectingAnAppointment_MovesTheGridToItsRow()
+        {
+            this.Calendar.SelectedAppointments.Add(this.Calendar.Appointments[55]);
+            Assert.Equal(55, this.Appointments.ActiveRow.ListIndex);
+            Assert.True(this.Appointments.EventManager.IsEnabled(GridEventIds.AfterRowActivate));
+        }
+
+        [Fact]
+        public void AnAppointmentRowWithoutTimes_CanBeMendedFromTheMessage()
+        {
+            DataTable table = this.Field<DataSet>("scheduleData").Tables["Appointments"];
+            DataRow bad = table.NewRow();
+            bad["Subject"] = DBNull.Value;
+            bad["StartDateTime"] = DBNull.Value;
+            bad["EndDateTime"] = DBNull.Value;
+
+            string message = AnswerMessageBoxOf(() => table.Rows.Add(bad), "Yes");
+
+            Assert.Equal(global::DataBinding_CS.Properties.Resources.AddFailed, message);
+            Appointment mended = this.Calendar.Appointments.Single(a => a.BindingListObject is DataRowView && ((DataRowView)a.BindingListObject).Row == bad);
+            Assert.Equal(global::DataBinding_CS.Properties.Resources.ErrorAppointment, mended.Subject);
+            Assert.Equal(mended.StartDateTime.AddHours(1), mended.EndDateTime);
+        }
+    }
+
+    public class ProgramTests
+    {
+        [Fact]
+        public void Main_ShowsTheSample_AndEndsWhenItCloses()
+        {
+            Form1 shown = null;
+            EventHandler closeWhenShown = null;
+            closeWhenShown = (s, e) =>
+            {
+                shown = Application.OpenForms.OfType<Form1>().FirstOrDefault();
+                if (shown != null && shown.Visible)
+                {
+                    Application.Idle -= closeWhenShown;
+                    shown.Close();
+                }
+            };
+            Application.Idle += closeWhenShown;
+
+            typeof(Form1).GetMethod("Main", BindingFlags.Static | BindingFlags.NonPublic).Invoke(null, null);
+
+            Assert.NotNull(shown);
+            Assert.True(shown.IsDisposed);
+        }
+    }
+}

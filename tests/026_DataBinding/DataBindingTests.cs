@@ -1,0 +1,191 @@
+using System;
+using System.Data;
+using System.Drawing;
+using System.Linq;
+using System.Reflection;
+using System.Windows.Forms;
+using Infragistics.Win.UltraWinGrid;
+using Infragistics.Win.UltraWinSchedule;
+using Xunit;
+
+// The forms of the tests share WinForms state: the tests run one at a time.
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
+
+namespace DataBinding.Tests
+{
+    public class DataBindingTests : IDisposable
+    {
+        private readonly global::DataBinding.DataBinding form = new global::DataBinding.DataBinding();
+
+        public DataBindingTests()
+        {
+            this.form.Show();
+            Application.DoEvents();
+        }
+
+        public void Dispose()
+        {
+            this.form.Close();
+        }
+
+        private T Field<T>(string name)
+        {
+            return (T)typeof(global::DataBinding.DataBinding).GetField(name, BindingFlags.Instance | BindingFlags.NonPublic).GetValue(this.form);
+        }
+
+        private UltraCalendarInfo Calendar
+        {
+            get { return this.Field<UltraCalendarInfo>("ultraCalendarInfo1"); }
+        }
+
+        private UltraGrid Appointments
+        {
+            get { return this.Field<UltraGrid>("AppointmentGrid"); }
+        }
+
+        private UltraGrid Owners
+        {
+            get { return this.Field<UltraGrid>("OwnersGrid"); }
+        }
+
+        private static void Raise(object control, string eventName, EventArgs e)
+        {
+            Delegate handlers = (Delegate)control.GetType().GetField(eventName, BindingFlags.Instance | BindingFlags.NonPublic).GetValue(control);
+            handlers.DynamicInvoke(control, e);
+        }
+
+        [Fact]
+        public void Load_BindsTheCalendarAndTheGridsToTheScheduleData()
+        {
+            Assert.Equal(26, this.Calendar.Owners.Count);
+            Assert.Equal("Andrew", this.Calendar.Owners["Andrew"].Name);
+            Assert.Equal(200, this.Calendar.Appointments.Count);
+            Assert.All(this.Calendar.Appointments.Skip(10), a => Assert.Equal(Color.Yellow, a.BarColor));
+            Assert.All(this.Calendar.Appointments.Take(10), a => Assert.Equal(Color.Green, a.BarColor));
+            Assert.Equal(200, this.Appointments.Rows.Count);
+            Assert.Equal(26, this.Owners.Rows.Count);
+            Assert.Equal(RecurrencePatternFrequency.Daily, this.Calendar.Appointments[3].Recurrence.PatternFrequency);
+            Assert.Null(this.Calendar.Appointments[10].Recurrence);
+        }
+
+        [Fact]
+        public void AppointmentGridLayout_UsesTheOwnersDropDownAndTheDefaults()
+        {
+            ColumnsCollection columns = this.Appointments.DisplayLayout.Bands[0].Columns;
+            Assert.Same(this.Field<UltraDropDown>("OwnersDropDown"), columns["OwnerKey"].ValueList);
+            Assert.Equal(Infragistics.Win.UltraWinGrid.ColumnStyle.DropDownList, columns["OwnerKey"].Style);
+            Assert.Equal(global::DataBinding.Properties.Resources.NewAppointment, columns["Subject"].DefaultCellValue);
+            Assert.IsType<UltraCalendarCombo>(columns["StartDateTime"].EditorComponent);
+            Assert.Equal(AllowAddNew.FixedAddRowOnTop, this.Appointments.DisplayLayout.Override.AllowAddNew);
+            Assert.Equal("Andrew", columns["OwnerKey"].ValueList.GetText("Andrew", ref this.index));
+        }
+
+        private int index;
+
+        [Fact]
+        public void OwnersGridLayout_HidesAllPropertiesAndLocksTheKey()
+        {
+            ColumnsCollection columns = this.Owners.DisplayLayout.Bands[0].Columns;
+            Assert.True(columns["AllProperties"].Hidden);
+            Assert.Equal(Activation.NoEdit, columns["Key"].CellActivation);
+        }
+
+        [Fact]
+        public void OwnersTemplateAddRow_GetsTheNextOwnerKey()
+        {
+            UltraGridRow template = null;
+            this.Owners.InitializeTemplateAddRow += (s, e) => template = e.TemplateAddRow;
+            this.Owners.DisplayLayout.Override.AllowAddNew = AllowAddNew.TemplateOnBottom;
+            this.Owners.SetDataBinding(this.Field<DataSet>("_scheduleData"), "Owners");
+            Assert.Equal(global::DataBinding.Properties.Resources.Owner + "0", template.Cells["Key"].Value);
+            this.Owners.SetDataBinding(this.Field<DataSet>("_scheduleData"), "Owners");
+            Assert.Equal(global::DataBinding.Properties.Resources.Owner + "1", template.Cells["Key"].Value);
+        }
+
+        [Fact]
+        public void ActivatingAnAppointmentRow_SelectsItsDayAndAppointment()
+        {
+            UltraGridRow row = this.Appointments.Rows[42];
+            this.Appointments.ActiveRow = row;
+
+            DateTime start = (DateTime)row.Cells["StartDateTime"].Value;
+            Assert.Equal(start.Date, this.Calendar.SelectedDateRanges[0].StartDate);
+            Assert.Equal(1, this.Calendar.SelectedAppointments.Count);
+            Assert.Equal(42, this.Calendar.SelectedAppointments[0].BindingListIndex);
+            Assert.True(this.Calendar.EventManager.IsEnabled(CalendarInfoEventIds.AfterSelectedAppointmentsChange));
+        }
+
+        [Fact]
+        public void SelectingAnAppointment_ActivatesItsRow()
+        {
+            Appointment appointment = this.Calendar.Appointments[77];
+            this.Calendar.SelectedAppointments.Add(appointment);
+
+            Assert.Equal(77, this.Appointments.ActiveRow.ListIndex);
+            Assert.Same(appointment, this.Calendar.SelectedAppointments[0]);
+            Assert.True(this.Appointments.EventManager.IsEnabled(GridEventIds.BeforeRowActivate));
+        }
+
+        [Fact]
+        public void ChangingAnOwnersVisibleCell_ShowsOrHidesTheOwner()
+        {
+            UltraGridRow row = this.Owners.Rows[4];
+            this.Owners.ActiveRow = row;
+            UltraGridCell visible = row.Cells["Visible"];
+            visible.Value = false;
+            Raise(this.Owners, "CellChange", new CellEventArgs(visible));
+            Assert.False(this.Calendar.Owners["Edward"].Visible);
+        }
+
+        [Fact]
+        public void AnOwnerRowWithATakenKey_IsReportedInAMessage()
+        {
+            string message = null;
+            EventHandler close = null;
+            close = (s, e) =>
+            {
+                Form box = Application.OpenForms.Cast<Form>().FirstOrDefault(f => f.GetType().Name == "MessageBoxForm");
+                if (box == null || !box.Visible)
+                    return;
+                Application.Idle -= close;
+                message = (string)box.GetType().GetField("msgbox_text", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(box);
+                box.Close();
+            };
+            Application.Idle += close;
+            try
+            {
+                this.Field<DataSet>("_scheduleData").Tables["Owners"].Rows.Add("Bob", DBNull.Value, DBNull.Value, true);
+            }
+            finally
+            {
+                Application.Idle -= close;
+            }
+            Assert.Equal(string.Format(global::DataBinding.Properties.Resources.OwnerErrorMessage, "Bob"), message);
+        }
+    }
+
+    public class ProgramTests
+    {
+        [Fact]
+        public void Main_ShowsTheSample_AndEndsWhenItCloses()
+        {
+            global::DataBinding.DataBinding shown = null;
+            EventHandler closeWhenShown = null;
+            closeWhenShown = (s, e) =>
+            {
+                shown = Application.OpenForms.OfType<global::DataBinding.DataBinding>().FirstOrDefault();
+                if (shown != null && shown.Visible)
+                {
+                    Application.Idle -= closeWhenShown;
+                    shown.Close();
+                }
+            };
+            Application.Idle += closeWhenShown;
+
+            typeof(global::DataBinding.DataBinding).Assembly.GetType("DataBinding.Program").GetMethod("Main", BindingFlags.Static | BindingFlags.NonPublic).Invoke(null, null);
+
+            Assert.NotNull(shown);
+            Assert.True(shown.IsDisposed);
+        }
+    }
+}

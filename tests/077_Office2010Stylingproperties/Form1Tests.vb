@@ -1,0 +1,80 @@
+Imports Infragistics.Win
+Imports Infragistics.Win.UltraWinScrollBar
+Imports Infragistics.Win.UltraWinToolbars
+Imports Infragistics.Win.UltraWinTree
+Imports Office2010_Styling_properties
+Imports Xunit
+
+Public Class Form1Tests
+
+    <Fact>
+    Public Sub Load_FillsTreeAndListAndAppliesTheOffice2010Look()
+        Using form As New Form1()
+            form.Show()
+            Assert.Equal(10, form.UltraTree1.Nodes.Count)
+            Dim child = form.UltraTree1.Nodes(2).Nodes(4)
+            Assert.Equal("Child 3,5", child.Text)
+            Assert.Equal("Grandchild 3,5,10", child.Nodes(9).Text)
+            Assert.Equal(5, form.UltraListView1.Items.Count)
+            Assert.Equal("My Music", form.UltraListView1.Items(2).Value)
+            Assert.Equal(EmbeddableElementDisplayStyle.Office2010, form.UltraColorPicker1.DisplayStyle)
+            Assert.Equal(UIElementButtonStyle.Office2010Button, form.UltraButton1.ButtonStyle)
+            Assert.Equal(ToolbarStyle.Office2010, form.UltraToolbarsManager1.Style)
+            Assert.Equal(ScrollBarViewStyle.Office2010, form.UltraTree1.ScrollBarLook.ViewStyle)
+            Assert.Same(UIElementDrawParams.Office2010RadioButtonGlyphInfo, form.UltraOptionSet1.GlyphInfo)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DisplayStyleCombo_StylesEveryEditor()
+        Using form As New Form1()
+            form.Show()
+            form.cmbDisplayStyle.Value = EmbeddableElementDisplayStyle.OfficeXP
+            For Each style In {form.UltraCalculatorDropDown1.DisplayStyle, form.UltraColorPicker1.DisplayStyle, form.UltraTimeZoneEditor1.DisplayStyle,
+                               form.UltraDateTimeEditor1.DisplayStyle, form.UltraFontNameEditor1.DisplayStyle, form.UltraMaskedEdit1.DisplayStyle}
+                Assert.Equal(EmbeddableElementDisplayStyle.OfficeXP, style)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ButtonStyleCombo_StylesTheButtonsWithoutOsThemes()
+        Using form As New Form1()
+            form.Show()
+            form.cmbButtonStyle.Value = UIElementButtonStyle.Popup
+            Assert.Equal(UIElementButtonStyle.Popup, form.UltraButton1.ButtonStyle)
+            Assert.Equal(UIElementButtonStyle.Popup, form.UltraCurrencyEditor1.ButtonStyle)
+            Assert.Equal(UIElementButtonStyle.Popup, form.UltraCheckEditor1.ButtonStyle)
+            Assert.Equal(UIElementButtonStyle.Popup, form.UltraScrollBar2.ButtonStyle)
+            Assert.Equal(DefaultableBoolean.False, form.UltraScrollBar2.UseOsThemes)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ScrollBarAndToolbarCombos_SetTheirStyles()
+        Using form As New Form1()
+            form.Show()
+            form.cmbViewStyle.Value = ScrollBarViewStyle.Office2007
+            Assert.Equal(ScrollBarViewStyle.Office2007, form.UltraScrollBar1.ViewStyle)
+            form.cmbStyle.Value = ToolbarStyle.Office2003
+            Assert.Equal(ToolbarStyle.Office2003, form.UltraToolbarsManager1.Style)
+            Assert.False(form.UltraToolbarsManager1.Office2007UICompatibility)
+            form.cmbScrollBarLook.Value = ScrollBarViewStyle.Standard
+            Assert.Equal(ScrollBarViewStyle.Standard, form.UltraTree1.ScrollBarLook.ViewStyle)
+            Assert.Equal(ScrollBarViewStyle.Standard, form.UltraListView1.ScrollBarLook.ViewStyle)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GlyphCheckBox_SwitchesBetweenOffice2010AndStandardGlyphs()
+        Using form As New Form1()
+            form.Show()
+            form.chkApplyGlyph.Checked = False
+            Assert.Same(UIElementDrawParams.StandardRadioButtonGlyphInfo, form.UltraOptionSet1.GlyphInfo)
+            Assert.Same(UIElementDrawParams.StandardCheckBoxGlyphInfo, form.UltraCheckEditor2.GlyphInfo)
+            form.chkApplyGlyph.Checked = True
+            Assert.Same(UIElementDrawParams.Office2010CheckBoxGlyphInfo, form.UltraCheckEditor2.GlyphInfo)
+        End Using
+    End Sub
+
+End Class

@@ -1,0 +1,109 @@
+Imports System.Reflection
+Imports Infragistics.Win
+Imports Infragistics.Win.UltraWinEditors
+Imports Infragistics.Win.UltraWinTabControl
+Imports Infragistics.Win.UltraWinTabs
+Imports TouchEnabledTabControls.VB
+Imports Xunit
+
+Public Class TabControlsFormTests
+
+    Private Shared Function Member(Of T)(form As Form, name As String) As T
+        Return DirectCast(form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(form, Nothing), T)
+    End Function
+
+    Private Shared Sub Run(test As Action(Of TabControlsForm))
+        Dim form As New TabControlsForm()
+        Try
+            form.Show()
+            Application.DoEvents()
+            test(form)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    ' "Tab" drives UltraTabControl1, "TabStrip" drives UltraTabStripControl1: each has its own handlers.
+    Private Shared Function Target(form As TabControlsForm, which As String) As UltraTabControl
+        Return If(which = "Tab", form.UltraTabControl1, form.UltraTabStripControl1)
+    End Function
+
+    <Theory>
+    <InlineData("Tab")>
+    <InlineData("TabStrip")>
+    Public Sub Load_PushesTheFirstComboChoicesToTheControl(which As String)
+        Run(Sub(form)
+                Dim tabs = Target(form, which)
+                Assert.Equal(ScrollButtonTypes.NextPrevious, tabs.ScrollButtonTypes)
+                Assert.Equal(TabCloseButtonLocation.None, tabs.CloseButtonLocation)
+                Assert.Equal(UltraTabControlStyle.Default, tabs.Style)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EnableTouchButton_TogglesTheProviderAndNamesTheNextAction()
+        Run(Sub(form)
+                form.btnEnableTouch.PerformClick()
+                Assert.False(form.UltraTouchProvider1.Enabled)
+                Assert.Equal("Enable Touch", form.btnEnableTouch.Text)
+                form.btnEnableTouch.PerformClick()
+                Assert.True(form.UltraTouchProvider1.Enabled)
+                Assert.Equal("Disable Touch", form.btnEnableTouch.Text)
+            End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("Tab")>
+    <InlineData("TabStrip")>
+    Public Sub ScrollButtonsCombo_SetsTheScrollButtonTypesByDisplayText(which As String)
+        Run(Sub(form)
+                Dim combo = Member(Of UltraComboEditor)(form, "ultraComboEditor_" & which & "_ScrollButtons")
+                combo.SelectedIndex = 5
+                Assert.Equal(ScrollButtonTypes.Thumb, Target(form, which).ScrollButtonTypes)
+                combo.SelectedIndex = 4
+                Assert.Equal(ScrollButtonTypes.FirstLast, Target(form, which).ScrollButtonTypes)
+            End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("Tab")>
+    <InlineData("TabStrip")>
+    Public Sub CloseButtonsCombo_MapsThePositionToTheLocation(which As String)
+        Run(Sub(form)
+                Member(Of UltraComboEditor)(form, "ultraComboEditor_" & which & "_CloseButtons").SelectedIndex = 3
+                Assert.Equal(TabCloseButtonLocation.Tab, Target(form, which).CloseButtonLocation)
+            End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("Tab")>
+    <InlineData("TabStrip")>
+    Public Sub StyleCombo_SetsTheStyle(which As String)
+        Run(Sub(form)
+                Member(Of UltraComboEditor)(form, "ultraComboEditor_" & which & "_Style").SelectedIndex = 2
+                Assert.Equal(UltraTabControlStyle.NotePageFlat, Target(form, which).Style)
+            End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("Tab")>
+    <InlineData("TabStrip")>
+    Public Sub ShowListButtonCheck_FlipsTheTabListButton(which As String)
+        Run(Sub(form)
+                Dim check = Member(Of UltraCheckEditor)(form, "ultraCheckEditor_" & which & "_ShowListButton")
+                check.Checked = True
+                Assert.Equal(DefaultableBoolean.True, Target(form, which).ShowTabListButton)
+                check.Checked = False
+                Assert.Equal(DefaultableBoolean.Default, Target(form, which).ShowTabListButton)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SelectingAStripTab_ShowsItsNumberInTheSharedEditor()
+        Run(Sub(form)
+                form.UltraTabStripControl1.SelectedTab = form.UltraTabStripControl1.Tabs(3)
+                Assert.Equal("4", Member(Of UltraTextEditor)(form, "ultraTextEditor_TabStrip").Text)
+            End Sub)
+    End Sub
+
+End Class

@@ -1,0 +1,71 @@
+Imports Infragistics.Win
+Imports Infragistics.Win.UltraWinEditors
+Imports Infragistics.Win.UltraWinGrid
+Imports AutoSuggestHighlightAppearance
+Imports Xunit
+
+Public Class MainFormTests
+
+    Private Shared Sub Run(test As Action(Of MainForm, ValueList))
+        Dim form As New MainForm()
+        Try
+            form.Show()
+            Application.DoEvents()
+            test(form, form.UltraGrid1.DisplayLayout.ValueLists("vList"))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Load_SharesOneDayListBetweenTheGridColumnAndTheCombo()
+        Run(Sub(form, list)
+                Assert.IsType(Of TestData)(form.UltraGrid1.DataSource)
+                Dim column = form.UltraGrid1.DisplayLayout.Bands(0).Columns("Label")
+                Assert.Same(list, column.ValueList)
+                Assert.Equal("Wednesday", form.UltraComboEditor1.Items(2).DisplayText)
+                Assert.Equal(AutoSuggestFilterMode.Contains, form.UltraGrid1.DisplayLayout.Bands(0).Columns(0).AutoSuggestFilterMode)
+                Assert.Equal(AutoSuggestFilterMode.Contains, form.UltraComboEditor1.AutoSuggestFilterMode)
+                Assert.Equal(New String() {"Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday", "Sunday"},
+                             list.ValueListItems.Cast(Of ValueListItem)().Select(Function(i) i.DisplayText).ToArray())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BoldCheck_IsCheckedBeforeTheListExists_SoOnlyALaterChangeReachesIt()
+        Run(Sub(form, list)
+                Assert.True(form.UltraCheckEditor_FontBold.Checked)
+                Assert.Equal(DefaultableBoolean.Default, list.AutoSuggestHighlightAppearance.FontData.Bold)
+                form.UltraCheckEditor_FontBold.Checked = False
+                Assert.Equal(DefaultableBoolean.False, list.AutoSuggestHighlightAppearance.FontData.Bold)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ItalicAndStrikeoutChecks_SetTheHighlightFont()
+        Run(Sub(form, list)
+                form.UltraCheckEditor_FontItalic.Checked = True
+                form.UltraCheckEditor_FontStrikeout.Checked = True
+                Assert.Equal(DefaultableBoolean.True, list.AutoSuggestHighlightAppearance.FontData.Italic)
+                Assert.Equal(DefaultableBoolean.True, list.AutoSuggestHighlightAppearance.FontData.Strikeout)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ForegroundButton_GivesTheHighlightItsColour()
+        Run(Sub(form, list)
+                form.btn_ForegroundRed.PerformClick()
+                Assert.Equal(Color.Red, list.AutoSuggestHighlightAppearance.ForeColor)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BackgroundButton_GivesTheSelectedSuggestionItsBackColour()
+        Run(Sub(form, list)
+                form.btn_ForegroundSkyBlue.PerformClick()
+                Assert.Equal(Color.DeepSkyBlue, list.AutoSuggestHighlightSelectedAppearance.BackColor)
+                Assert.True(list.AutoSuggestHighlightAppearance.BackColor.IsEmpty)
+            End Sub)
+    End Sub
+
+End Class

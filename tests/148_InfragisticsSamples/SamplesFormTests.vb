@@ -1,0 +1,87 @@
+Imports Infragistics.Samples
+Imports Infragistics.Win.Misc
+Imports Infragistics.Win.UltraWinGrid
+Imports Xunit
+
+Public Class SamplesFormTests
+
+    Private Shared Function Find(Of T As Control)(form As Form, name As String) As T
+        Return DirectCast(form.Controls.Find(name, True).Single(), T)
+    End Function
+
+    ''' <summary>The text box the grid shows while a header is being edited.</summary>
+    Private Shared Function HeaderEditBox(grid As UltraGrid) As TextBox
+        Return grid.Controls.OfType(Of TextBox)().Single()
+    End Function
+
+    <Fact>
+    Public Sub Load_PutsColumnsIntoTheirGroups()
+        Dim form As New SamplesForm()
+        Try
+            form.Show()
+            Dim band = Find(Of UltraGrid)(form, "ultraGrid1").DisplayLayout.Bands(0)
+            Assert.Equal(RowLayoutStyle.GroupLayout, band.RowLayoutStyle)
+            Assert.Equal(4, band.Groups.Count)
+            Assert.Same(band.Groups("UnitsSold"), band.Columns("SoldTotalUnits").RowLayoutColumnInfo.ParentGroup)
+            Assert.Equal(2, band.Columns("SoldTotalUnits").Header.VisiblePosition)
+            Assert.Same(band.Groups("Transaction"), band.Columns("Profit").RowLayoutColumnInfo.ParentGroup)
+            Assert.Same(band.Groups("CarDetails"), band.Columns("Year").RowLayoutColumnInfo.ParentGroup)
+            Assert.Null(band.Columns("SalesDate").RowLayoutColumnInfo.ParentGroup)
+            Assert.Equal(AllowHeaderEditing.True, band.Layout.Override.AllowEditingGroupHeaders)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EditGroupHeader_NewCaptionShowsOnItsButton()
+        Dim form As New SamplesForm()
+        Try
+            form.Show()
+            Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
+            Find(Of UltraButton)(form, "btnEditGroupHeader").PerformClick()
+            HeaderEditBox(grid).Text = "Deal"
+            ' Starting another header's edit ends this one.
+            Find(Of UltraButton)(form, "btnEditBandHeader").PerformClick()
+            Assert.Equal("Deal", grid.DisplayLayout.Bands(0).Groups("Transaction").Header.Caption)
+            Assert.Equal("Edit group header Deal", Find(Of UltraButton)(form, "btnEditGroupHeader").Text)
+            Assert.Equal("Edit column header", Find(Of UltraButton)(form, "btnEditColumnHeader").Text)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EditColumnHeader_NewCaptionShowsOnItsButton()
+        Dim form As New SamplesForm()
+        Try
+            form.Show()
+            Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
+            Find(Of UltraButton)(form, "btnEditColumnHeader").PerformClick()
+            HeaderEditBox(grid).Text = "Units"
+            Find(Of UltraButton)(form, "btnEditBandHeader").PerformClick()
+            Assert.Equal("Units", grid.DisplayLayout.Bands(0).Columns("SoldTotalUnits").Header.Caption)
+            Assert.Equal("Edit column header Units", Find(Of UltraButton)(form, "btnEditColumnHeader").Text)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EditBandHeader_ChangesTheBandCaptionButNoButton()
+        Dim form As New SamplesForm()
+        Try
+            form.Show()
+            Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
+            Find(Of UltraButton)(form, "btnEditBandHeader").PerformClick()
+            HeaderEditBox(grid).Text = "Sales"
+            Find(Of UltraButton)(form, "btnEditColumnHeader").PerformClick()
+            Assert.Equal("Sales", grid.DisplayLayout.Bands(0).Header.Caption)
+            Assert.Equal("Edit group header", Find(Of UltraButton)(form, "btnEditGroupHeader").Text)
+            Assert.Equal("Edit column header", Find(Of UltraButton)(form, "btnEditColumnHeader").Text)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+End Class
