@@ -325,7 +325,7 @@ Public Class ToolbarManagerControl
         Me.UltraToolbarsManager1.Tools("RightAlign").SharedProps.NotificationBadgeText = _rm.GetString("Three")
 
         ' Justify
-        Me.UltraToolbarsManager1.Tools("Justify").SharedProps.NotificationBadgeText = _rm.GetString("four")
+        Me.UltraToolbarsManager1.Tools("Justify").SharedProps.NotificationBadgeText = _rm.GetString("Four")
 
         ' Undo
         Me.UltraToolbarsManager1.Tools("Undo").SharedProps.NotificationBadgeText = _rm.GetString("Five")

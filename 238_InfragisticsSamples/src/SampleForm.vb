@@ -73,7 +73,7 @@ Public Class SampleForm
     Public Sub InitializeForm()
         Me.UltraFormManager1.FormStyleSettings.Caption = My.Resources.Resources.SampleTitle
 
-        LoadImagesFor(Me, SplitterTop, Nothing, Nothing)
+        FormManager.LoadImagesFor(Me, SplitterTop, Nothing, Nothing)
 
         Me.sampleInfo.SampleDescription = My.Resources.SamplesBrowser.SampleDescription
         Me.sampleInfo.SampleTitle = My.Resources.Resources.CodeViewer

@@ -15,6 +15,7 @@ namespace Infragistics.Win
 		FontItalic = 1L << 7,
 		FontUnderline = 1L << 8,
 		FontData = FontBold | FontItalic | FontUnderline,
+		BorderColor = 1L << 9,
 		ForceColumnHeaderAppearance = 1L << 40,
 	}
 }

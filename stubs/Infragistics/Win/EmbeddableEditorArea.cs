@@ -5,5 +5,7 @@ namespace Infragistics.Win
 	{
 		Default,
 		Text,
+		Editor,
+		Value,
 	}
 }

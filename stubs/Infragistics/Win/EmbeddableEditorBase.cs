@@ -1,12 +1,31 @@
-// Stand-in for the vendor control library (not its code): the base of the editors embedded in grid cells and headers.
+// Stand-in for the vendor control library (not its code): the base of the editors embedded in grid cells, tree nodes and headers.
 using System;
+using System.Drawing;
+using System.Windows.Forms;
 
 namespace Infragistics.Win
 {
 	public abstract class EmbeddableEditorBase
 	{
+		protected EmbeddableEditorBase()
+		{
+		}
+
+		/// <summary>The owner asked for settings when a control hosts the editor without its own.</summary>
+		protected EmbeddableEditorBase(EmbeddableEditorOwnerBase defaultOwner)
+		{
+			this.DefaultOwner = defaultOwner;
+		}
+
+		public EmbeddableEditorOwnerBase DefaultOwner { get; private set; }
+
 		/// <summary>The stand-in editors take every type.</summary>
 		public virtual bool CanEditType(Type type)
+		{
+			return true;
+		}
+
+		public virtual bool CanRenderType(Type type)
 		{
 			return true;
 		}
@@ -17,5 +36,66 @@ namespace Infragistics.Win
 		}
 
 		public EmbeddableUIElementBase ElementBeingEdited { get; protected set; }
+
+		public virtual bool Focused
+		{
+			get { return false; }
+		}
+
+		public virtual bool CanFocus
+		{
+			get { return true; }
+		}
+
+		public virtual bool IsValid
+		{
+			get { return true; }
+		}
+
+		public virtual object Value { get; set; }
+
+		public virtual string CurrentEditText
+		{
+			get { return this.Value != null ? this.Value.ToString() : string.Empty; }
+		}
+
+		public virtual bool Focus()
+		{
+			return false;
+		}
+
+		public virtual bool IsInputKey(Keys keyData)
+		{
+			return false;
+		}
+
+		/// <summary>The stand-in editors draw no element of their own: null, and the host draws the value as text.</summary>
+		public virtual EmbeddableUIElementBase GetEmbeddableElement(UIElement parentElement, EmbeddableEditorOwnerBase owner, object ownerContext, bool includeEditElements, bool reserveSpaceForEditElements, bool drawOuterBorders, bool isToolTip, EmbeddableUIElementBase previousElement)
+		{
+			return null;
+		}
+
+		public virtual Type GetEmbeddableElementType()
+		{
+			return null;
+		}
+
+		public virtual EmbeddableEditorBase Clone(EmbeddableEditorOwnerBase defaultOwner)
+		{
+			return (EmbeddableEditorBase)this.MemberwiseClone();
+		}
+
+		/// <summary>Empty: the host then uses its own size.</summary>
+		protected virtual Size GetSize(ref EditorSizeInfo sizeInfo)
+		{
+			return Size.Empty;
+		}
+
+		/// <summary>The size the editor asks for the owner's context (for hosts).</summary>
+		internal Size GetSizeFor(EmbeddableEditorOwnerBase owner, object ownerContext)
+		{
+			EditorSizeInfo sizeInfo = new EditorSizeInfo(owner, ownerContext);
+			return this.GetSize(ref sizeInfo);
+		}
 	}
 }

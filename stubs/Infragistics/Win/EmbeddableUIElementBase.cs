@@ -8,6 +8,16 @@ namespace Infragistics.Win
 			this.OwnerContext = ownerContext;
 		}
 
+		/// <summary>The flags are kept as given; the stand-in draws no edit parts of its own.</summary>
+		protected EmbeddableUIElementBase(UIElement parent, EmbeddableEditorOwnerBase owner, EmbeddableEditorBase editor, object ownerContext, bool includeEditElements, bool reserveSpaceForEditElements, bool drawOuterBorders, bool isToolTip) : base(parent)
+		{
+			this.Owner = owner;
+			this.Editor = editor;
+			this.OwnerContext = ownerContext;
+		}
+
 		public object OwnerContext { get; private set; }
+		public EmbeddableEditorOwnerBase Owner { get; private set; }
+		public EmbeddableEditorBase Editor { get; private set; }
 	}
 }

@@ -7,5 +7,6 @@ namespace Infragistics.Win
 		RadioButton,
 		Radio,
 		CheckMark,
+		OptionButton,
 	}
 }

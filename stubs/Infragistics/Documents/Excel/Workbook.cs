@@ -126,6 +126,69 @@ namespace Infragistics.Documents.Excel
 			}
 		}
 
+		/// <summary>The content type of relationship parts, which the packages write themselves from the relationships.</summary>
+		private const string RelationshipsContentType = "application/vnd.openxmlformats-package.relationships+xml";
+
+		/// <summary>Writes the workbook (see Save(Stream)) into a package that the factory opens on the file: each part and relationship is copied into it.</summary>
+		public void Save(string fileName, Infragistics.Documents.Core.Packaging.IPackageFactory packageFactory)
+		{
+			using (System.IO.MemoryStream workbook = new System.IO.MemoryStream())
+			{
+				this.Save(workbook);
+				workbook.Position = 0;
+				using (System.IO.Packaging.Package source = System.IO.Packaging.Package.Open(workbook, System.IO.FileMode.Open, System.IO.FileAccess.Read))
+				using (System.IO.FileStream file = new System.IO.FileStream(fileName, System.IO.FileMode.Create, System.IO.FileAccess.ReadWrite))
+				using (Infragistics.Documents.Core.Packaging.IPackage target = packageFactory.Open(file, System.IO.FileMode.Create))
+				{
+					// Mono's packaging reads a package's or part's relationships only once asked for them, and fails to read
+					// the empty relationships part that its first CreateRelationship makes; asking first avoids that.
+					target.GetRelationships();
+					foreach (System.IO.Packaging.PackageRelationship relationship in source.GetRelationships())
+						target.CreateRelationship(relationship.TargetUri, (Infragistics.Documents.Core.Packaging.RelationshipTargetMode)relationship.TargetMode, relationship.RelationshipType, relationship.Id);
+					foreach (System.IO.Packaging.PackagePart part in source.GetParts())
+					{
+						if (part.ContentType == RelationshipsContentType)
+							continue;
+						Infragistics.Documents.Core.Packaging.IPackagePart targetPart = target.CreatePart(part.Uri, part.ContentType);
+						using (System.IO.Stream from = part.GetStream(System.IO.FileMode.Open, System.IO.FileAccess.Read))
+						using (System.IO.Stream to = targetPart.GetStream(System.IO.FileMode.Create, System.IO.FileAccess.Write))
+							from.CopyTo(to);
+						targetPart.GetRelationships();
+						foreach (System.IO.Packaging.PackageRelationship relationship in part.GetRelationships())
+							targetPart.CreateRelationship(relationship.TargetUri, (Infragistics.Documents.Core.Packaging.RelationshipTargetMode)relationship.TargetMode, relationship.RelationshipType, relationship.Id);
+					}
+				}
+			}
+		}
+
+		/// <summary>Reads a workbook (see Load(Stream)) from the package that the factory opens on the file: its parts and relationships are copied out of it.</summary>
+		public static Workbook Load(string fileName, Infragistics.Documents.Core.Packaging.IPackageFactory packageFactory)
+		{
+			System.IO.MemoryStream workbook = new System.IO.MemoryStream();
+			using (System.IO.FileStream file = System.IO.File.OpenRead(fileName))
+			using (Infragistics.Documents.Core.Packaging.IPackage source = packageFactory.Open(file, System.IO.FileMode.Open))
+			using (System.IO.Packaging.Package target = System.IO.Packaging.Package.Open(workbook, System.IO.FileMode.Create, System.IO.FileAccess.ReadWrite))
+			{
+				target.GetRelationships();
+				foreach (Infragistics.Documents.Core.Packaging.IPackageRelationship relationship in source.GetRelationships())
+					target.CreateRelationship(relationship.TargetUri, (System.IO.Packaging.TargetMode)relationship.TargetMode, relationship.RelationshipType, relationship.Id);
+				foreach (Infragistics.Documents.Core.Packaging.IPackagePart part in source.GetParts())
+				{
+					if (part.ContentType == RelationshipsContentType)
+						continue;
+					System.IO.Packaging.PackagePart targetPart = target.CreatePart(part.Uri, part.ContentType, System.IO.Packaging.CompressionOption.Normal);
+					using (System.IO.Stream from = part.GetStream(System.IO.FileMode.Open, System.IO.FileAccess.Read))
+					using (System.IO.Stream to = targetPart.GetStream(System.IO.FileMode.Create, System.IO.FileAccess.Write))
+						from.CopyTo(to);
+					targetPart.GetRelationships();
+					foreach (Infragistics.Documents.Core.Packaging.IPackageRelationship relationship in part.GetRelationships())
+						targetPart.CreateRelationship(relationship.TargetUri, (System.IO.Packaging.TargetMode)relationship.TargetMode, relationship.RelationshipType, relationship.Id);
+				}
+			}
+			workbook.Position = 0;
+			return Load(workbook);
+		}
+
 		/// <summary>A table with its style; its columns' sort conditions sort its rows and their filters become the table's filters.</summary>
 		private static void SaveTable(ClosedXML.Excel.IXLWorksheet sheet, WorksheetTable table)
 		{

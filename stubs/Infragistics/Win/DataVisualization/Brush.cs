@@ -10,5 +10,12 @@ namespace Infragistics.Win.DataVisualization
         {
             return new SolidColorBrush { Color = color };
         }
+
+        /// <summary>A drawing brush of one colour serves as a brush of that colour (other drawing brushes as none).</summary>
+        public static implicit operator Brush(System.Drawing.Brush brush)
+        {
+            System.Drawing.SolidBrush solid = brush as System.Drawing.SolidBrush;
+            return solid == null ? null : new SolidColorBrush { Color = solid.Color };
+        }
     }
 }

@@ -16,6 +16,22 @@ namespace Infragistics.Win.DataVisualization
         public double MaximumValue { get; set; }
         public Brush ScaleBrush { get; set; }
         public double LabelExtent { get; set; }
+        public double TickStrokeThickness { get; set; }
+        public int MinorTickCount { get; set; }
+        public double MinorTickStrokeThickness { get; set; }
+        public Brush TickBrush { get; set; }
+        public Brush MinorTickBrush { get; set; }
+
+        /// <summary>The Reset methods put a tick setting back to its unset value.</summary>
+        public void ResetTickStartExtent() { this.TickStartExtent = 0; }
+        public void ResetTickEndExtent() { this.TickEndExtent = 0; }
+        public void ResetTickStrokeThickness() { this.TickStrokeThickness = 0; }
+        public void ResetMinorTickStartExtent() { this.MinorTickStartExtent = 0; }
+        public void ResetMinorTickEndExtent() { this.MinorTickEndExtent = 0; }
+        public void ResetMinorTickCount() { this.MinorTickCount = 0; }
+        public void ResetMinorTickStrokeThickness() { this.MinorTickStrokeThickness = 0; }
+        public void ResetTickBrush() { this.TickBrush = null; }
+        public void ResetMinorTickBrush() { this.MinorTickBrush = null; }
         public double ScaleStartAngle { get; set; }
         public double ScaleEndAngle { get; set; }
         public double ScaleStartExtent { get; set; }

@@ -8,5 +8,6 @@ namespace Infragistics.Win.Misc
 		Rectangular3D,
 		RectangularSolid,
 		Alternate,
+		Rectangle,
 	}
 }

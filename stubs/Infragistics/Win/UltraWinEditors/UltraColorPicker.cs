@@ -12,6 +12,9 @@ namespace Infragistics.Win.UltraWinEditors
         private object value;
 
         public event EventHandler ColorChanged;
+
+        /// <summary>The colour the picker offers as its default.</summary>
+        public Color DefaultColor { get; set; }
         public event EventHandler ValueChanged;
 
         public object Value

@@ -98,6 +98,12 @@ namespace Infragistics.Win.UltraWinEditors
 		public ButtonDisplayStyle DropDownButtonDisplayStyle { get; set; }
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 
+		/// <summary>The editor's main element (the stand-in has no element tree).</summary>
+		public UIElement UIElement
+		{
+			get { return null; }
+		}
+
 		public bool Nullable { get; set; } = true;
 
 		/// <summary>The index of the first item whose display text starts with the text (case-insensitive), or -1.</summary>
@@ -218,13 +224,31 @@ namespace Infragistics.Win.UltraWinEditors
 		/// <summary>The drop-down shows the items' texts.</summary>
 		protected override void OnDropDown(EventArgs e)
 		{
+			this.SyncList();
+			base.OnDropDown(e);
+		}
+
+		private void SyncList()
+		{
 			this.syncing = true;
 			base.Items.Clear();
 			foreach (ValueListItem item in this.items)
 				base.Items.Add(item.DisplayText ?? string.Empty);
 			base.SelectedIndex = this.selectedIndex;
 			this.syncing = false;
-			base.OnDropDown(e);
+		}
+
+		/// <summary>Mono's combo box opens its list only when the list has items, so the items' texts are put in before a click or key can open it.</summary>
+		protected override void OnMouseDown(MouseEventArgs e)
+		{
+			this.SyncList();
+			base.OnMouseDown(e);
+		}
+
+		protected override void OnKeyDown(KeyEventArgs e)
+		{
+			this.SyncList();
+			base.OnKeyDown(e);
 		}
 
 		protected override void OnSelectionChangeCommitted(EventArgs e)

@@ -5,6 +5,10 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class RowScrollRegion
 	{
+		/// <summary>Brings the row into view (the stand-in grid keeps its scroll position).</summary>
+		public void ScrollRowIntoView(UltraGridRow row)
+		{
+		}
 
 	}
 }

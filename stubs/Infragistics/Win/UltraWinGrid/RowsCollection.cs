@@ -74,13 +74,18 @@ namespace Infragistics.Win.UltraWinGrid
 			this.rows.Clear();
 		}
 
-		public IEnumerator<UltraGridRow> GetEnumerator()
+		public RowEnumerator GetEnumerator()
 		{
 			List<UltraGridRow> current = new List<UltraGridRow>();
 			if (this.List != null)
 				foreach (object listObject in this.List)
 					current.Add(this.GetRow(listObject));
-			return current.GetEnumerator();
+			return new RowEnumerator(current.GetEnumerator());
+		}
+
+		IEnumerator<UltraGridRow> IEnumerable<UltraGridRow>.GetEnumerator()
+		{
+			return this.GetEnumerator();
 		}
 
 		IEnumerator IEnumerable.GetEnumerator()

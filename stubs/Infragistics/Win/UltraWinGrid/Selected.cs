@@ -9,7 +9,11 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			this.cells = new SelectedCellsCollection(grid);
 			this.Columns = new SelectedColsCollection(grid);
+			this.Rows = new SelectedRowsCollection(grid);
 		}
+
+		/// <summary>The selected rows.</summary>
+		public SelectedRowsCollection Rows { get; private set; }
 
 		/// <summary>The selected column headers.</summary>
 		public SelectedColsCollection Columns { get; private set; }

@@ -65,6 +65,7 @@ namespace Infragistics.Win.UltraWinGrid
 		public event EventHandler<Infragistics.Win.UIElementEventArgs> MouseLeaveElement;
 		public event EventHandler<Infragistics.Win.PropertyChangedEventArgs> PropertyChanged;
 		public event EventHandler<DoubleClickCellEventArgs> DoubleClickCell;
+		public event EventHandler<ClickCellEventArgs> ClickCell;
 		public event EventHandler<DoubleClickHeaderEventArgs> DoubleClickHeader;
 		public event EventHandler<DoubleClickRowEventArgs> DoubleClickRow;
 		public event EventHandler<BeforeSummaryDialogEventArgs> BeforeSummaryDialog;
@@ -120,6 +121,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public TextRenderingMode TextRenderingMode { get; set; }
 		public IUIElementDrawFilter DrawFilter { get; set; }
 
+		public RowScrollRegion ActiveRowScrollRegion { get; } = new RowScrollRegion();
+
 		public Selected Selected
 		{
 			get { return this.selected; }
@@ -167,7 +170,7 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			if (this.currencyManager != null)
 				this.currencyManager.PositionChanged -= this.OnCurrencyManagerPositionChanged;
-			this.currencyManager = this.dataSource != null && this.BindingContext != null ? this.BindingContext[this.dataSource, this.dataMember ?? string.Empty] as CurrencyManager : null;
+			this.currencyManager = this.dataSource != null && this.BindingContext != null ? this.BindingContext[this.dataSource, this.BoundMember] as CurrencyManager : null;
 			if (this.currencyManager != null)
 				this.currencyManager.PositionChanged += this.OnCurrencyManagerPositionChanged;
 		}
@@ -355,11 +358,23 @@ namespace Infragistics.Win.UltraWinGrid
 				this.list.Remove(listObject);
 		}
 
+		/// <summary>The data member bound: a data set with none set binds its first table.</summary>
+		private string BoundMember
+		{
+			get
+			{
+				System.Data.DataSet dataSet = this.dataSource as System.Data.DataSet;
+				if (string.IsNullOrEmpty(this.dataMember) && dataSet != null && dataSet.Tables.Count > 0)
+					return dataSet.Tables[0].TableName;
+				return this.dataMember ?? string.Empty;
+			}
+		}
+
 		private void Bind()
 		{
 			if (this.list is IBindingList)
 				((IBindingList)this.list).ListChanged -= this.OnListChanged;
-			this.list = this.dataSource == null ? null : ListBindingHelper.GetList(this.dataSource, this.dataMember ?? string.Empty) as IList;
+			this.list = this.dataSource == null ? null : ListBindingHelper.GetList(this.dataSource, this.BoundMember) as IList;
 			UltraGridBand band = this.displayLayout.Bands[0];
 			band.Columns.ClearBound();
 			this.displayLayout.Bands.RemoveChildBands();
@@ -730,7 +745,7 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
-		/// <summary>A left press on a cell makes its row and the cell active, selects the cell where its band selects single cells (raising BeforeSelectChange, whose cancel keeps the selection, then AfterSelectChange) and raises ClickCellButton for a button column; a left press on a column header goes to OnHeaderMouseDown.</summary>
+		/// <summary>A left press on a cell makes its row and the cell active, selects the cell where its band selects single cells, or its row where the layout's click selects single rows (raising BeforeSelectChange, whose cancel keeps the selection, then AfterSelectChange) and raises ClickCellButton for a button column; a left press on a column header goes to OnHeaderMouseDown.</summary>
 		protected override void OnMouseDown(MouseEventArgs e)
 		{
 			this.Focus();
@@ -747,8 +762,16 @@ namespace Infragistics.Win.UltraWinGrid
 					this.selected.Columns.Reset();
 					this.selected.Cells.Add(cell);
 				}
+				if (this.displayLayout.Override.CellClickAction == CellClickAction.RowSelect && this.displayLayout.Override.SelectTypeRow == SelectType.Single
+					&& !(this.selected.Rows.Count == 1 && this.selected.Rows[0] == cell.Row) && !this.OnBeforeSelectChange(new BeforeSelectChangeEventArgs(typeof(UltraGridRow))))
+				{
+					this.selected.Rows.Reset();
+					this.selected.Rows.Add(cell.Row);
+				}
 				if (cell.Column.Style == ColumnStyle.Button && this.ClickCellButton != null)
 					this.ClickCellButton(this, new CellEventArgs(cell));
+				if (this.ClickCell != null)
+					this.ClickCell(this, new ClickCellEventArgs(cell));
 				this.Invalidate();
 			}
 			else if (e.Button == MouseButtons.Left)

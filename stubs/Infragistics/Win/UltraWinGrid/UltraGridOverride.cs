@@ -15,6 +15,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public Appearance CellAppearance { get; set; } = new Appearance();
 		public CellClickAction CellClickAction { get; set; }
 		public int CellPadding { get; set; }
+		public int MinRowHeight { get; set; }
+		public int MaxSelectedRows { get; set; }
 		public int CellSpacing { get; set; }
 		public Appearance GroupByRowAppearance { get; set; } = new Appearance();
 		public Appearance HeaderAppearance { get; set; } = new Appearance();

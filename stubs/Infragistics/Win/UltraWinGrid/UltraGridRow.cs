@@ -83,6 +83,30 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.DataErrorInfo; }
 		}
 
+		/// <summary>Whether the row is among the grid's selected rows; selecting one where rows are selected singly drops the others.</summary>
+		public bool Selected
+		{
+			get { return this.Grid.Selected.Rows.Contains(this); }
+			set
+			{
+				SelectedRowsCollection rows = this.Grid.Selected.Rows;
+				if (!value)
+					rows.Remove(this);
+				else if (!rows.Contains(this))
+				{
+					if (this.Grid.DisplayLayout.Override.SelectTypeRow == SelectType.Single)
+						rows.Reset();
+					rows.Add(this);
+				}
+			}
+		}
+
+		/// <summary>Makes the row the grid's active row.</summary>
+		public void Activate()
+		{
+			this.Grid.ActiveRow = this;
+		}
+
 		/// <summary>Whether this is the grid's active row.</summary>
 		public bool Activated
 		{

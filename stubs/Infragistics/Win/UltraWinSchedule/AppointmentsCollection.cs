@@ -26,6 +26,12 @@ namespace Infragistics.Win.UltraWinSchedule
 			return appointment;
 		}
 
+		/// <summary>Adds an appointment at the time, as long as the default duration (half an hour).</summary>
+		public Appointment Add(System.DateTime startDateTime, string subject)
+		{
+			return this.Add(startDateTime, startDateTime.AddMinutes(30), subject);
+		}
+
 		public Appointment Add(System.DateTime startDateTime, System.DateTime endDateTime, string subject)
 		{
 			return this.Add(new Appointment(startDateTime, endDateTime) { Subject = subject });

@@ -13,5 +13,13 @@ namespace Infragistics.Win.UltraWinSchedule
 		public System.DateTime StartDate { get; set; }
 		public System.DateTime EndDate { get; set; }
 		public string Name { get; set; }
+
+		private Appearance appearance;
+
+		public Appearance Appearance
+		{
+			get { return this.appearance ?? (this.appearance = new Appearance()); }
+			set { this.appearance = value; }
+		}
 	}
 }

@@ -13,6 +13,14 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		public DateTime Date { get; set; }
 		public string Description { get; set; }
+
+		private Appearance appearance;
+
+		public Appearance Appearance
+		{
+			get { return this.appearance ?? (this.appearance = new Appearance()); }
+			set { this.appearance = value; }
+		}
 		public Owner Owner { get; set; }
 	}
 }

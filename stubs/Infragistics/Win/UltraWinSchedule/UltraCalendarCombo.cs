@@ -11,6 +11,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		public UltraCalendarCombo()
 		{
 			base.Format = DateTimePickerFormat.Custom;
+			// Until a Format is set the date shows as a short date.
+			this.CustomFormat = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern;
 		}
 
 		public DateButtonsCollection DateButtons { get; } = new DateButtonsCollection();

@@ -9,5 +9,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		public bool AllowFocus { get; set; } = true;
 		public UIElementBorderStyle BorderStyle { get; set; }
 		public Appearance ScrollButtonAppearance { get; set; }
+		public Appearance Appearance { get; set; } = new Appearance();
+		public DefaultableBoolean YearScrollButtonsVisible { get; set; }
 	}
 }

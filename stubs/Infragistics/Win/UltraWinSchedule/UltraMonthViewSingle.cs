@@ -4,5 +4,6 @@ namespace Infragistics.Win.UltraWinSchedule
 	public class UltraMonthViewSingle : UltraMonthViewSingleBase
 	{
 		public int VisibleWeeks { get; set; }
+		public WeekHeaderDisplayStyle WeekHeaderDisplayStyle { get; set; }
 	}
 }

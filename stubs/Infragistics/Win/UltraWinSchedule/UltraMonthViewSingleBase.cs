@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): the base of the month and week views, keeping their owner settings.
+// Stand-in for the vendor control library (not its code): the base of the month and week views, keeping their owner settings; drawn plainly as a grid of the weeks shown (six from the week of the first of the current month; one, the current week, for the week view) under a row of day-of-week headers, each day listing its holidays, appointments and notes.
 namespace Infragistics.Win.UltraWinSchedule
 {
 	public abstract class UltraMonthViewSingleBase : ControlWithActivityBase
@@ -7,11 +7,147 @@ namespace Infragistics.Win.UltraWinSchedule
 		public OwnerDisplayStyle OwnerDisplayStyle { get; set; }
 		public OwnerNavigationStyle OwnerNavigationStyle { get; set; }
 		public DefaultableBoolean ShowOwnerHeader { get; set; }
+		public TimeDisplayStyleEnum TimeDisplayStyle { get; set; }
 
 		/// <summary>The setting, with Default counting as True.</summary>
 		public bool ShowOwnerHeaderResolved
 		{
 			get { return this.ShowOwnerHeader != DefaultableBoolean.False; }
+		}
+
+		private Appearance appearance;
+
+		public Appearance Appearance
+		{
+			get { return this.appearance ?? (this.appearance = new Appearance()); }
+			set { this.appearance = value; }
+		}
+
+		private const int HeaderHeight = 20;
+		private const int LineHeight = 16;
+
+		/// <summary>The first day shown.</summary>
+		private System.DateTime FirstShownDate
+		{
+			get
+			{
+				System.DateTime today = System.DateTime.Today;
+				System.DateTime start = this is UltraWeekView ? today : new System.DateTime(today.Year, today.Month, 1);
+				int back = ((int)start.DayOfWeek - (int)System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek + 7) % 7;
+				return start.AddDays(-back);
+			}
+		}
+
+		private int WeeksShown
+		{
+			get { return this is UltraWeekView ? 1 : 6; }
+		}
+
+		private System.Drawing.Size CellSize
+		{
+			get { return new System.Drawing.Size(System.Math.Max(1, this.ClientSize.Width / 7), System.Math.Max(1, (this.ClientSize.Height - HeaderHeight) / this.WeeksShown)); }
+		}
+
+		/// <summary>The row (-1 for the header row) and column at the point, or false outside the grid.</summary>
+		private bool HitCell(int x, int y, out int row, out int column)
+		{
+			System.Drawing.Size cell = this.CellSize;
+			column = x < 0 ? -1 : x / cell.Width;
+			row = y < HeaderHeight ? -1 : (y - HeaderHeight) / cell.Height;
+			return y >= 0 && column >= 0 && column < 7 && row < this.WeeksShown;
+		}
+
+		/// <summary>The activities of the date as they are listed in its cell: holidays, appointments, then notes.</summary>
+		private System.Collections.Generic.List<object> GetActivities(System.DateTime date)
+		{
+			System.Collections.Generic.List<object> activities = new System.Collections.Generic.List<object>();
+			UltraCalendarInfo info = this.CalendarInfo;
+			foreach (Holiday holiday in info.Holidays)
+				if (holiday.StartDate.Date <= date && date <= holiday.EndDate.Date)
+					activities.Add(holiday);
+			foreach (Appointment appointment in info.Appointments)
+				if (appointment.StartDateTime.Date == date)
+					activities.Add(appointment);
+			foreach (Note note in info.Notes)
+				if (note.Date.Date == date)
+					activities.Add(note);
+			return activities;
+		}
+
+		/// <summary>The activity listed at the point, or null.</summary>
+		private object GetActivityFromPoint(int x, int y)
+		{
+			int row, column;
+			if (!this.HitCell(x, y, out row, out column) || row < 0)
+				return null;
+			int line = (y - HeaderHeight - row * this.CellSize.Height) / LineHeight - 1;
+			System.Collections.Generic.List<object> activities = this.GetActivities(this.FirstShownDate.AddDays(row * 7 + column));
+			return line >= 0 && line < activities.Count ? activities[line] : null;
+		}
+
+		public Appointment GetAppointmentFromPoint(int x, int y)
+		{
+			return this.GetActivityFromPoint(x, y) as Appointment;
+		}
+
+		public Holiday GetHolidayFromPoint(int x, int y)
+		{
+			return this.GetActivityFromPoint(x, y) as Holiday;
+		}
+
+		public Note GetNoteFromPoint(int x, int y)
+		{
+			return this.GetActivityFromPoint(x, y) as Note;
+		}
+
+		public Day GetDayFromPoint(int x, int y)
+		{
+			int row, column;
+			return this.HitCell(x, y, out row, out column) && row >= 0 ? new Day(this.FirstShownDate.AddDays(row * 7 + column)) : null;
+		}
+
+		public Week GetWeekFromPoint(int x, int y)
+		{
+			int row, column;
+			return this.HitCell(x, y, out row, out column) && row >= 0 ? new Week(this.FirstShownDate.AddDays(row * 7)) : null;
+		}
+
+		/// <summary>The day of the week of the header at the point, or null.</summary>
+		public DayOfWeek GetDayOfWeekFromPoint(int x, int y)
+		{
+			int row, column;
+			return this.HitCell(x, y, out row, out column) && row < 0 ? new DayOfWeek(this.FirstShownDate.AddDays(column).DayOfWeek) : null;
+		}
+
+		protected override void OnPaint(System.Windows.Forms.PaintEventArgs e)
+		{
+			base.OnPaint(e);
+			System.Drawing.Size cell = this.CellSize;
+			System.Drawing.Graphics g = e.Graphics;
+			System.Windows.Forms.TextFormatFlags flags = System.Windows.Forms.TextFormatFlags.Left | System.Windows.Forms.TextFormatFlags.SingleLine | System.Windows.Forms.TextFormatFlags.EndEllipsis;
+			for (int column = 0; column < 7; column++)
+			{
+				System.Drawing.Rectangle header = new System.Drawing.Rectangle(column * cell.Width, 0, cell.Width, HeaderHeight);
+				g.FillRectangle(System.Drawing.SystemBrushes.Control, header);
+				System.Windows.Forms.TextRenderer.DrawText(g, this.FirstShownDate.AddDays(column).DayOfWeek.ToString(), this.Font, header, this.ForeColor, flags | System.Windows.Forms.TextFormatFlags.VerticalCenter);
+			}
+			for (int row = 0; row < this.WeeksShown; row++)
+			{
+				for (int column = 0; column < 7; column++)
+				{
+					System.DateTime date = this.FirstShownDate.AddDays(row * 7 + column);
+					System.Drawing.Rectangle bounds = new System.Drawing.Rectangle(column * cell.Width, HeaderHeight + row * cell.Height, cell.Width, cell.Height);
+					g.DrawRectangle(System.Drawing.SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
+					System.Windows.Forms.TextRenderer.DrawText(g, date.ToString("d"), this.Font, new System.Drawing.Rectangle(bounds.X + 2, bounds.Y, bounds.Width - 4, LineHeight), this.ForeColor, flags);
+					System.Collections.Generic.List<object> activities = this.GetActivities(date);
+					for (int i = 0; i < activities.Count; i++)
+					{
+						object activity = activities[i];
+						string text = activity is Holiday ? ((Holiday)activity).Name : activity is Appointment ? ((Appointment)activity).Subject : ((Note)activity).Description;
+						System.Windows.Forms.TextRenderer.DrawText(g, text, this.Font, new System.Drawing.Rectangle(bounds.X + 4, bounds.Y + (i + 1) * LineHeight, bounds.Width - 6, LineHeight), this.ForeColor, flags);
+					}
+				}
+			}
 		}
 	}
 }

@@ -5,6 +5,8 @@ namespace Infragistics.Win.UltraWinSchedule
 	{
 		Default,
 		Office2010,
-		Office2007
+		Office2007,
+		Office2003,
+		Standard
 	}
 }

@@ -11,6 +11,7 @@ namespace Infragistics.Win.UltraWinToolbars
 		}
 
 		public NavigationMenu NavigationMenu { get; private set; }
+		public Infragistics.Win.Notifications.NotificationBadgeSettings NotificationBadgeSettings { get; } = new Infragistics.Win.Notifications.NotificationBadgeSettings();
 		public ApplicationMenu2010DisplayStyle DisplayStyle { get; set; }
 
 		internal ApplicationMenu2010DisplayStyle DisplayStyleResolved

@@ -37,7 +37,9 @@ namespace Infragistics.Win.UltraWinToolbars
         RoundedCornersWithThemedBackground,
         RibbonAndStatusbar,
         Ribbon,
+        RoundedSizable,
         RoundedSize4,
         WindowRegion,
+        RibbonWindow,
     }
 }

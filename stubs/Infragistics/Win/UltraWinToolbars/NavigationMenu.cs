@@ -16,6 +16,12 @@ namespace Infragistics.Win.UltraWinToolbars
 
 		/// <summary>The tools the designer puts in the menu.</summary>
 		public ToolsCollection NonInheritedTools { get; } = new ToolsCollection();
+
+		/// <summary>The menu's tools (the stand-in inherits none, so its own).</summary>
+		public ToolsCollection Tools
+		{
+			get { return this.NonInheritedTools; }
+		}
 		public Border3DSide BorderSides { get; set; } = Border3DSide.All;
 		public UIElementBorderStyle BorderStyle { get; set; }
 

@@ -6,7 +6,19 @@ namespace Infragistics.Win.UltraWinToolbars
 		internal QuickAccessToolbar(UltraToolbarsManager manager)
 		{
 			this.NonInheritedTools = new ToolsCollection { LookupManager = manager };
+			this.ContextMenuTools = new ToolsCollection { LookupManager = manager };
 		}
+
+		/// <summary>The toolbar's tools (the stand-in inherits none, so its own).</summary>
+		public ToolsCollection Tools
+		{
+			get { return this.NonInheritedTools; }
+		}
+
+		/// <summary>The tools its context menu offers to add.</summary>
+		public ToolsCollection ContextMenuTools { get; private set; }
+
+		public Infragistics.Win.Notifications.NotificationBadgeSettings NotificationBadgeSettings { get; } = new Infragistics.Win.Notifications.NotificationBadgeSettings();
 
 		/// <summary>The tools the toolbar shows.</summary>
 		public ToolsCollection NonInheritedTools { get; private set; }

@@ -10,7 +10,10 @@ namespace Infragistics.Win.UltraWinToolbars
 			this.Tabs = new RibbonTabCollection(manager);
 			this.ApplicationMenu = new ApplicationMenu(manager);
 			this.QuickAccessToolbar = new QuickAccessToolbar(manager);
+			this.ApplicationMenu2010.NavigationMenu.NonInheritedTools.LookupManager = manager;
 		}
+
+		public string Caption { get; set; }
 
 		public bool Visible { get; set; }
 		public Image ApplicationMenuButtonImage { get; set; }

@@ -5,8 +5,14 @@ namespace Infragistics.Win.UltraWinToolbars
 	{
 		/// <summary>A group the designer makes; it joins a manager when added to a tab's groups.</summary>
 		public RibbonGroup(string key)
-			: this(key, null)
+			: this(key, (UltraToolbarsManager)null)
 		{
+		}
+
+		public RibbonGroup(string key, string caption)
+			: this(key, (UltraToolbarsManager)null)
+		{
+			this.Caption = caption;
 		}
 
 		internal RibbonGroup(string key, UltraToolbarsManager manager)
@@ -17,6 +23,8 @@ namespace Infragistics.Win.UltraWinToolbars
 
 		public string Key { get; private set; }
 		public string Caption { get; set; }
+		public RibbonGroupToolLayoutDirection LayoutDirection { get; set; }
+		public RibbonToolSize PreferredToolSize { get; set; }
 		public RibbonGroupSettings Settings { get; } = new RibbonGroupSettings();
 
 		/// <summary>The tools the group shows (instances of the manager's tools).</summary>

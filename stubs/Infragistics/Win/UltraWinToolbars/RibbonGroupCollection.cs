@@ -16,10 +16,15 @@ namespace Infragistics.Win.UltraWinToolbars
 		public void AddRange(RibbonGroup[] groups)
 		{
 			foreach (RibbonGroup group in groups)
-			{
-				group.Tools.LookupManager = this.manager;
 				this.Add(group);
-			}
+		}
+
+		/// <summary>A group added here looks its tools up among the tab's manager's tools.</summary>
+		protected override void InsertItem(int index, RibbonGroup group)
+		{
+			if (this.manager != null)
+				group.Tools.LookupManager = this.manager;
+			base.InsertItem(index, group);
 		}
 
 		/// <summary>The manager of the tab the groups belong to, handed on to their tools.</summary>

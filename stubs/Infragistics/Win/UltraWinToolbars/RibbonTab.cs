@@ -5,8 +5,14 @@ namespace Infragistics.Win.UltraWinToolbars
 	{
 		/// <summary>A tab the designer makes; it joins a manager when added to a ribbon's tabs.</summary>
 		public RibbonTab(string key)
-			: this(key, null)
+			: this(key, (UltraToolbarsManager)null)
 		{
+		}
+
+		public RibbonTab(string key, string caption)
+			: this(key, (UltraToolbarsManager)null)
+		{
+			this.Caption = caption;
 		}
 
 		internal RibbonTab(string key, UltraToolbarsManager manager)
@@ -18,6 +24,7 @@ namespace Infragistics.Win.UltraWinToolbars
 		public string Key { get; private set; }
 		public string Caption { get; set; }
 		public string ContextualTabGroupKey { get; set; }
+		public Infragistics.Win.Notifications.NotificationBadgeSettings NotificationBadgeSettings { get; } = new Infragistics.Win.Notifications.NotificationBadgeSettings();
 		public RibbonGroupCollection Groups { get; private set; }
 	}
 }

@@ -16,9 +16,24 @@ namespace Infragistics.Win.UltraWinToolbars
 		public void AddRange(RibbonTab[] tabs)
 		{
 			foreach (RibbonTab tab in tabs)
-			{
-				tab.Groups.Manager = this.manager;
 				this.Add(tab);
+		}
+
+		/// <summary>A tab added here joins the manager: its groups' tools look the manager's tools up.</summary>
+		protected override void InsertItem(int index, RibbonTab tab)
+		{
+			tab.Groups.Manager = this.manager;
+			base.InsertItem(index, tab);
+		}
+
+		public RibbonTab this[string key]
+		{
+			get
+			{
+				foreach (RibbonTab tab in this)
+					if (tab.Key == key)
+						return tab;
+				throw new System.Collections.Generic.KeyNotFoundException("No ribbon tab with the key '" + key + "'.");
 			}
 		}
 

@@ -12,6 +12,10 @@ namespace Infragistics.Win.UltraWinToolbars
 		public string ToolTipText { get; set; }
 		public string ToolTipTitle { get; set; }
 		public string Category { get; set; }
+		public string NotificationBadgeText { get; set; }
+		/// <summary>Whether the tool is listed among the popular commands of the customize dialog.</summary>
+		public bool PopularCommand { get; set; }
+		public Infragistics.Win.Notifications.NotificationBadgeSettings NotificationBadgeSettings { get; } = new Infragistics.Win.Notifications.NotificationBadgeSettings();
 		public AppearancesLarge AppearancesLarge { get; } = new AppearancesLarge();
 		public ToolDisplayStyle DisplayStyle { get; set; }
 		public int MergeOrder { get; set; }

@@ -7,5 +7,6 @@ namespace Infragistics.Win.UltraWinToolbars
 		Office2003,
 		Office2007,
 		Office2010,
+		Office2013,
 	}
 }

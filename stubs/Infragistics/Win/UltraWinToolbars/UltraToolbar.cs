@@ -22,5 +22,13 @@ namespace Infragistics.Win.UltraWinToolbars
 		{
 			get { return this.nonInheritedTools; }
 		}
+
+		/// <summary>The toolbar's tools (the stand-in inherits none, so its own).</summary>
+		public ToolsCollection Tools
+		{
+			get { return this.nonInheritedTools; }
+		}
+
+		public Infragistics.Win.Notifications.NotificationBadgeSettings NotificationBadgeSettings { get; } = new Infragistics.Win.Notifications.NotificationBadgeSettings();
 	}
 }

@@ -18,6 +18,23 @@ namespace Infragistics.Win.UltraWinToolbars
 			get { return this.toolbars[index]; }
 		}
 
+		/// <summary>The manager the toolbars belong to; their tools look its tools up.</summary>
+		internal UltraToolbarsManager Manager { get; set; }
+
+		public UltraToolbar this[string key]
+		{
+			get { return this.toolbars.Find(t => t.Key == key); }
+		}
+
+		/// <summary>Adds an empty toolbar of the key and returns it.</summary>
+		public UltraToolbar AddToolbar(string key)
+		{
+			UltraToolbar toolbar = new UltraToolbar(key);
+			toolbar.NonInheritedTools.LookupManager = this.Manager;
+			this.toolbars.Add(toolbar);
+			return toolbar;
+		}
+
 		public void AddRange(UltraToolbar[] toolbars)
 		{
 			this.toolbars.AddRange(toolbars);

@@ -27,6 +27,7 @@ namespace Infragistics.Win.UltraWinToolbars
 		{
 			this.tools = new RootToolsCollection(this);
 			this.ribbon = new Ribbon(this);
+			this.toolbars.Manager = this;
 		}
 
 		public UltraToolbarsManager(IContainer container) : this()
@@ -57,6 +58,7 @@ namespace Infragistics.Win.UltraWinToolbars
 		public int ShowFullMenusDelay { get; set; }
 		public ToolbarStyle Style { get; set; }
 		public bool Office2007UICompatibility { get; set; } = true;
+		public Infragistics.Win.Notifications.NotificationBadgeSettings NotificationBadgeSettings { get; } = new Infragistics.Win.Notifications.NotificationBadgeSettings();
 		public IUIElementCreationFilter CreationFilter { get; set; }
 		public IUIElementDrawFilter DrawFilter { get; set; }
 		public Size ImageSizeSmall { get; set; }

@@ -1,0 +1,8 @@
+// Stand-in for the vendor control library (not its code): a chart layer showing crosshair lines at the pointer.
+namespace Infragistics.Win.DataVisualization
+{
+    public class CrosshairLayer : Series
+    {
+        public bool IsAxisAnnotationEnabled { get; set; }
+    }
+}

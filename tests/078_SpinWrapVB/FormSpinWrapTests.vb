@@ -1,0 +1,99 @@
+Imports Infragistics.Win.UltraWinEditors
+Imports Infragistics.Win.UltraWinMaskedEdit
+Imports SpinWrap_VB
+Imports Xunit
+
+Public Class FormSpinWrapTests
+
+    Private Shared Function F(Of T As Control)(form As Form, name As String) As T
+        Return DirectCast(form.Controls.Find(name, True).Single(), T)
+    End Function
+
+    <Fact>
+    Public Sub Load_SetsTheLimits_ShowsThem_AndWrapsEveryEditor()
+        Using form As New FormSpinWrap()
+            form.Show()
+            Assert.Equal((10.15).ToString("f"), F(Of Label)(form, "lblMinUltraNumericEditor").Text)
+            Assert.Equal((10.3).ToString("f"), F(Of Label)(form, "lblMaxUltraNumericEditor").Text)
+            Assert.Equal((9.5D).ToString("c"), F(Of Label)(form, "lblMaxUltraCurrencyEditor").Text)
+            Assert.Equal(New Date(2000, 6, 1).ToShortDateString(), F(Of Label)(form, "lblMinUltraCalendarCombo").Text)
+            Assert.True(form.ultraNumericEditor1.SpinWrap)
+            Assert.True(form.ultraCalendarCombo1.SpinWrap)
+            Assert.Equal(10.2, form.ultraNumericEditor1.Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NumericLimitEditors_MoveTheLimits_AndPullTheValueInside()
+        Using form As New FormSpinWrap()
+            form.Show()
+            F(Of UltraNumericEditor)(form, "ultraNumericEditorMin").Value = 10.25
+            Assert.Equal(10.25D, form.ultraNumericEditor1.MinValue)
+            Assert.Equal(10.25, form.ultraNumericEditor1.Value)
+            Assert.Equal((10.25).ToString("f"), F(Of Label)(form, "lblMinUltraNumericEditor").Text)
+            F(Of UltraNumericEditor)(form, "ultraNumericEditorMax").Value = 10.28
+            Assert.Equal(10.28D, form.ultraNumericEditor1.MaxValue)
+            Assert.Equal(10.25, form.ultraNumericEditor1.Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CurrencyMaximumBelowTheMinimum_IsRaisedToTheMinimum()
+        Using form As New FormSpinWrap()
+            form.Show()
+            Dim max = F(Of UltraCurrencyEditor)(form, "ultraCurrencyEditorMax")
+            max.Value = 9.1D
+            Assert.Equal(9.1D, form.ultraCurrencyEditor1.MaxValue)
+            Assert.Equal(9.1D, form.ultraCurrencyEditor1.Value)
+            max.Value = 8D
+            Assert.Equal(9D, max.Value)
+            Assert.Equal(9D, form.ultraCurrencyEditor1.MaxValue)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DateLimitEditors_MoveTheDateLimits_OfTheDateEditorsAndTheCalendar()
+        Using form As New FormSpinWrap()
+            form.Show()
+            Dim future As New Date(2040, 1, 1)
+            F(Of UltraDateTimeEditor)(form, "ultraDateTimeEditorMin").Value = future
+            Assert.Equal(future, form.ultraDateTimeEditor1.MinDate)
+            Assert.Equal(future, CDate(form.ultraDateTimeEditor1.Value))
+            F(Of UltraDateTimeEditor)(form, "maskedEditMin").Value = future
+            Assert.Equal(future, CDate(form.ultraMaskedEdit1.MinValue))
+            Assert.Equal(future, CDate(form.ultraMaskedEdit1.Value))
+            F(Of UltraDateTimeEditor)(form, "calendarComboMax").Value = New Date(2010, 1, 1)
+            Assert.Equal(New Date(2010, 1, 1), form.ultraCalendarInfo1.MaxDate)
+            Assert.Equal(New Date(2010, 1, 1), CDate(form.ultraCalendarCombo1.Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SpinWrapCheckBoxes_TurnWrappingOffForTheirEditor()
+        Using form As New FormSpinWrap()
+            form.Show()
+            F(Of UltraCheckEditor)(form, "ckUltraNumericEditor").Checked = False
+            F(Of UltraCheckEditor)(form, "ckUltraCalendarCombo").Checked = False
+            Assert.False(form.ultraNumericEditor1.SpinWrap)
+            Assert.False(form.ultraCalendarCombo1.SpinWrap)
+            Assert.True(form.ultraCurrencyEditor1.SpinWrap)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SpinningPastTheMaximum_WrapsToTheMinimum_OnlyWithSpinWrap()
+        Using form As New FormSpinWrap()
+            form.Show()
+            Dim editor = form.ultraNumericEditor1
+            editor.Increment = 0.1D
+            editor.UpButton()
+            Assert.Equal(10.3, editor.Value)
+            editor.UpButton()
+            Assert.Equal(10.15, editor.Value)
+            F(Of UltraCheckEditor)(form, "ckUltraNumericEditor").Checked = False
+            editor.DownButton()
+            Assert.Equal(10.15, editor.Value)
+        End Using
+    End Sub
+
+End Class

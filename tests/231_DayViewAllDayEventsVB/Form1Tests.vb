@@ -1,0 +1,56 @@
+Imports DayViewAllDayEvents_VB
+Imports Infragistics.Win.UltraWinSchedule
+Imports Xunit
+
+Public Class Form1Tests
+
+    <Fact>
+    Public Sub Load_AddsFifteenAllDayEventsOfTodayForEachVisibleOwner()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+
+            Dim info = form.dayView.CalendarInfo
+            Dim owners = info.VisibleOwners.Cast(Of Owner)().ToList()
+            Assert.Equal(2, owners.Count)
+            Assert.Equal(15 * owners.Count, info.Appointments.Count)
+            For Each appt As Appointment In info.Appointments
+                Assert.True(appt.AllDayEvent)
+                Assert.Equal(DateTime.Today, appt.StartDateTime)
+                Assert.Equal(DateTime.Today.AddDays(1).AddSeconds(-1), appt.EndDateTime)
+            Next
+            Assert.Equal("Event: 15 - Other Owner", info.Appointments(29).Subject)
+            Assert.Same(owners(1), info.Appointments(29).Owner)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ScrollingCombo_SetsTheAllDayEventAreaScrollingOfItsIndex()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            form.UltraComboEditor_Scrolling.SelectedIndex = 2
+            Assert.Equal(AllDayEventAreaScrolling.ScrollBars, form.dayView.AllDayEventAreaScrolling)
+            form.UltraComboEditor_Scrolling.SelectedIndex = 3
+            Assert.Equal(AllDayEventAreaScrolling.ScrollButtonsAndScrollBars, form.dayView.AllDayEventAreaScrolling)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PreferredMaxHeightEditor_SetsTheAreaHeight()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            form.UltraNumericEditor_PreferredMaxHeight.Value = 80
+            Assert.Equal(80, form.dayView.AllDayEventAreaPreferredMaxHeight)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+End Class
