@@ -4,6 +4,7 @@ using System.IO;
 using System.Drawing;
 using System.Windows.Forms;
 using Infragistics.Win;
+using HeaderUIElement = Infragistics.Win.UltraWinGrid.HeaderUIElement;
 
 namespace EmbeddableEditors
 {

@@ -33,7 +33,7 @@ Partial Public Class NotesDataBinding
             Dim currentDir As DirectoryInfo = Directory.GetParent(Application.StartupPath)
             ' The file is opened read-only; if it is missing, the exception is raised from
             ' this getter.
-            Dim fsXML As New FileStream(currentDir.FullName + "..\Data\Employees.xml", FileMode.Open, FileAccess.Read)
+            Dim fsXML As New FileStream(currentDir.FullName + "\..\Data\Employees.xml", FileMode.Open, FileAccess.Read)
             _employeesDataSet.ReadXml(fsXML)
             fsXML.Close()
 

@@ -66,8 +66,9 @@ Public Class SampleForm
         ' read it.
         Me._isUpdating = True
 
-        Me.utbHorizontalZoom.Value = CInt(Me.DataChart.WindowScaleHorizontal)
-        Me.utbVerticalZoom.Value = CInt(Me.DataChart.WindowScaleVertical)
+        ' The sliders hold the window scale in thousandths (1000 is the whole plot).
+        Me.utbHorizontalZoom.Value = CInt(Me.DataChart.WindowScaleHorizontal * 1000)
+        Me.utbVerticalZoom.Value = CInt(Me.DataChart.WindowScaleVertical * 1000)
         Me._isUpdating = False
 
     End Sub

@@ -5,6 +5,9 @@ using Infragistics.Win.UltraWinEditors;
 using Infragistics.Win.UltraWinSchedule;
 using Xunit;
 
+// The forms of both test classes must not be made on two threads at once (WinForms and GDI+ are not thread-safe).
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
+
 namespace AllDayEvents.Tests
 {
     public class AllDayEventsTests : IDisposable

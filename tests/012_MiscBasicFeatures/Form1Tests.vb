@@ -4,6 +4,9 @@ Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinExplorerBar
 Imports Xunit
 
+' The forms of both test classes must not be made on two threads at once (WinForms and GDI+ are not thread-safe).
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' The explorer bar raises its group and item events when the sample's buttons add and remove them, and its
 ''' selected group events when a group header is clicked; the sample logs each one in the event log.

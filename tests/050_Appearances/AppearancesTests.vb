@@ -79,7 +79,7 @@ Public Class MainTests
 
     Private ReadOnly Property Calendar As UltraMonthViewSingle
         Get
-            Return form.UltraMonthViewSingle1
+            Return DirectCast(form.Controls.Find("UltraMonthViewSingle1", True).Single(), UltraMonthViewSingle)
         End Get
     End Property
 

@@ -22,9 +22,9 @@ Public Class Form1Tests
 
             Assert.True(File.Exists(fileName))
             ' The load button reads the file the same way.
-            Dim workbook = Workbook.Load(fileName, New PackageFactory())
-            Assert.Equal("Test Worksheet", workbook.Worksheets(0).Name)
-            Assert.Equal("This workbook was saved through a custom package factory.", workbook.Worksheets(0).Rows(0).Cells(0).Value)
+            Dim loaded = Workbook.Load(fileName, New PackageFactory())
+            Assert.Equal("Test Worksheet", loaded.Worksheets(0).Name)
+            Assert.Equal("This workbook was saved through a custom package factory.", loaded.Worksheets(0).Rows(0).Cells(0).Value)
         Finally
             form.Close()
             File.Delete(fileName)

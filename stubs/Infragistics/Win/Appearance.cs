@@ -62,6 +62,7 @@ namespace Infragistics.Win
             set { this.imageBackground = value; AnimatedImageManager.Animate(value); }
         }
         public Image ImageBackgroundDisabled { get; set; }
+        public ImageBackgroundStretchMargins ImageBackgroundStretchMargins { get; set; }
         public VAlign TextVAlign { get; set; }
         public string TextVAlignAsString { get; set; }
         public FontData FontData { get; } = new FontData();

@@ -7,5 +7,6 @@ namespace Infragistics.Win
 		SuggestAppend,
 		Default,
 		Append,
+		None,
 	}
 }

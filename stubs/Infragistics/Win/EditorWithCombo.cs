@@ -9,6 +9,10 @@ namespace Infragistics.Win
 		{
 		}
 
+		public EditorWithCombo(EmbeddableEditorOwnerBase defaultOwner) : base(defaultOwner)
+		{
+		}
+
 		/// <summary>The stand-in editor's own list never drops down.</summary>
 		public bool IsDroppedDown
 		{

@@ -3,5 +3,12 @@ namespace Infragistics.Win
 {
 	public class EditorWithText : EmbeddableEditorBase
 	{
+		public EditorWithText()
+		{
+		}
+
+		public EditorWithText(EmbeddableEditorOwnerBase defaultOwner) : base(defaultOwner)
+		{
+		}
 	}
 }

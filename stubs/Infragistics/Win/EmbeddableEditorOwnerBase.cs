@@ -86,6 +86,41 @@ namespace Infragistics.Win
 			return false;
 		}
 
+		/// <summary>Without a custom area: the owner's answer for the area, then the library's default text and border colours for what is still asked for.</summary>
+		public bool ResolveAppearance(object ownerContext, ref AppearanceData appearance, ref AppearancePropFlags requestedProps, EmbeddableEditorArea area, bool hotTracking)
+		{
+			bool resolved = this.ResolveAppearance(ownerContext, ref appearance, ref requestedProps, area, hotTracking, null);
+			if ((requestedProps & AppearancePropFlags.ForeColor) != 0 && appearance.ForeColor.IsEmpty)
+			{
+				appearance.ForeColor = SystemColors.WindowText;
+				requestedProps &= ~AppearancePropFlags.ForeColor;
+			}
+			if ((requestedProps & AppearancePropFlags.BorderColor) != 0 && appearance.BorderColor.IsEmpty)
+			{
+				appearance.BorderColor = SystemColors.ControlDark;
+				requestedProps &= ~AppearancePropFlags.BorderColor;
+			}
+			return resolved;
+		}
+
+		/// <summary>No extra information: false.</summary>
+		public virtual bool GetExtendedInfo(object ownerContext, ref object info)
+		{
+			return false;
+		}
+
+		public virtual bool GetPromptChar(object ownerContext, out char promptChar)
+		{
+			promptChar = '_';
+			return false;
+		}
+
+		public virtual bool GetPadChar(object ownerContext, out char padChar)
+		{
+			padChar = ' ';
+			return false;
+		}
+
 		public virtual Control GetControl(object ownerContext)
 		{
 			return null;

@@ -212,6 +212,16 @@ namespace Infragistics.Win
 			return null;
 		}
 
+		/// <summary>Whether the mouse pointer is over the element's rectangle in its control.</summary>
+		public bool IsMouseOverElement
+		{
+			get
+			{
+				Control control = this.Control;
+				return control != null && control.IsHandleCreated && this.rect.Contains(control.PointToClient(Control.MousePosition));
+			}
+		}
+
 		public bool Disposed { get; private set; }
 
 		public void Dispose()
@@ -264,6 +274,47 @@ namespace Infragistics.Win
 
 		protected virtual void DrawImageBackground(ref UIElementDrawParams drawParams)
 		{
+		}
+
+		protected virtual void DrawForeground(ref UIElementDrawParams drawParams)
+		{
+		}
+
+		protected virtual bool DrawsFocusRect
+		{
+			get { return false; }
+		}
+
+		/// <summary>Draws the element for a host: the back colour and border of its resolved appearance, its foreground, then its children.</summary>
+		internal void DrawElement(Graphics graphics)
+		{
+			AppearanceData appearance = new AppearanceData();
+			AppearancePropFlags requested = AppearancePropFlags.BackColor | AppearancePropFlags.ForeColor | AppearancePropFlags.BorderColor;
+			this.InitAppearance(ref appearance, ref requested);
+			UIElementDrawParams drawParams = new UIElementDrawParams { Graphics = graphics, Element = this, ElementDrawingRect = this.rect, AppearanceData = appearance };
+			if (!appearance.BackColor.IsEmpty)
+			{
+				using (SolidBrush brush = new SolidBrush(appearance.BackColor))
+					graphics.FillRectangle(brush, this.rect);
+			}
+			this.DrawBackColor(ref drawParams);
+			this.DrawImageBackground(ref drawParams);
+			UIElementBorderStyle borderStyle = this.BorderStyle;
+			if (borderStyle != UIElementBorderStyle.None && borderStyle != UIElementBorderStyle.Default && this.rect.Width > 0 && this.rect.Height > 0)
+			{
+				using (Pen pen = new Pen(appearance.BorderColor.IsEmpty ? SystemColors.ControlDark : appearance.BorderColor))
+				{
+					if (borderStyle == UIElementBorderStyle.Dotted)
+						pen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot;
+					else if (borderStyle == UIElementBorderStyle.Dashed)
+						pen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dash;
+					graphics.DrawRectangle(pen, this.rect.X, this.rect.Y, this.rect.Width - 1, this.rect.Height - 1);
+				}
+			}
+			this.DrawForeground(ref drawParams);
+			this.VerifyChildElements();
+			foreach (UIElement child in this.ChildElements)
+				child.DrawElement(graphics);
 		}
 	}
 }

@@ -18,5 +18,6 @@ namespace Infragistics.Win
         Rounded4,
         Rounded4Thick,
         TwoColor,
+        ThinSolid,
     }
 }

@@ -3,6 +3,9 @@ namespace Infragistics.Controls.Barcodes
 {
     public enum EanUpcCodeType
     {
-        UpcA
+        Ean13,
+        Ean8,
+        UpcA,
+        UpcE,
     }
 }

@@ -26,5 +26,7 @@ namespace Infragistics.Win.DataVisualization
         public double TitleAngle { get; set; }
         public Brush MajorStroke { get; set; }
         public double MajorStrokeThickness { get; set; }
+        public Brush Stroke { get; set; }
+        public double StrokeThickness { get; set; }
     }
 }

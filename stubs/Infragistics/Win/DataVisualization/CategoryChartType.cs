@@ -5,6 +5,13 @@ namespace Infragistics.Win.DataVisualization
     {
         Line,
         Area,
-        Column
+        Column,
+        Point,
+        StepLine,
+        StepArea,
+        Spline,
+        SplineArea,
+        Waterfall,
+        Auto
     }
 }

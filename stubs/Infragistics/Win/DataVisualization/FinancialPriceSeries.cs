@@ -4,5 +4,8 @@ namespace Infragistics.Win.DataVisualization
     public class FinancialPriceSeries : FinancialSeries
     {
         public TrendLineType TrendLineType { get; set; }
+        public int TrendLinePeriod { get; set; }
+        public double TrendLineThickness { get; set; }
+        public Brush TrendLineBrush { get; set; }
     }
 }

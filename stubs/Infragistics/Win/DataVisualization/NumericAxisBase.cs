@@ -6,5 +6,6 @@ namespace Infragistics.Win.DataVisualization
         public double MinimumValue { get; set; }
         public double MaximumValue { get; set; }
         public double Interval { get; set; }
+        public bool IsLogarithmic { get; set; }
     }
 }

@@ -5,9 +5,12 @@ namespace Infragistics.Win.DataVisualization
     {
         public string Name { get; set; }
         public Brush Brush { get; set; }
+        public Brush Outline { get; set; }
         public double StartValue { get; set; }
         public double EndValue { get; set; }
         public double OuterStartExtent { get; set; }
         public double OuterEndExtent { get; set; }
+        public double InnerStartExtent { get; set; }
+        public double InnerEndExtent { get; set; }
     }
 }

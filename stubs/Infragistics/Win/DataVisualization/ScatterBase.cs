@@ -8,5 +8,9 @@ namespace Infragistics.Win.DataVisualization
         public NumericXAxis XAxis { get; set; }
         public NumericYAxis YAxis { get; set; }
         public MarkerType MarkerType { get; set; }
+        public TrendLineType TrendLineType { get; set; }
+        public int TrendLinePeriod { get; set; }
+        public double TrendLineThickness { get; set; }
+        public Brush TrendLineBrush { get; set; }
     }
 }

@@ -37,6 +37,13 @@ namespace Infragistics.Win.DataVisualization
         public double MinorTickCount { get; set; }
         public Brush ValueBrush { get; set; }
         public Brush TargetValueBrush { get; set; }
+        public Brush TickBrush { get; set; }
+        public double TickStrokeThickness { get; set; }
+        public double TickStartExtent { get; set; }
+        public double TickEndExtent { get; set; }
+        public Brush MinorTickBrush { get; set; }
+        public double MinorTickStrokeThickness { get; set; }
+        public double MinorTickStartExtent { get; set; }
 
         /// <summary>Drawn plainly: the ranges as grey bands, the value as a bar, the target as a line, and a label at each interval of the scale whose text FormatLabel may change.</summary>
         protected override void OnPaint(PaintEventArgs e)

@@ -35,6 +35,27 @@ namespace Infragistics.Win.DataVisualization
         public double WindowScaleHorizontal { get; set; } = 1;
         public double WindowScaleVertical { get; set; } = 1;
 
+        /// <summary>The shown window's left and top edge as a share of the plot (0 at the left and top).</summary>
+        public double WindowPositionHorizontal { get; set; }
+        public double WindowPositionVertical { get; set; }
+
+        /// <summary>The shown window as a share of the plot: its position and scale.</summary>
+        public Rectangle WindowRect
+        {
+            get { return new Rectangle(this.WindowPositionHorizontal, this.WindowPositionVertical, this.WindowScaleHorizontal, this.WindowScaleVertical); }
+            set
+            {
+                this.WindowPositionHorizontal = value.X;
+                this.WindowPositionVertical = value.Y;
+                this.WindowScaleHorizontal = value.Width;
+                this.WindowScaleVertical = value.Height;
+            }
+        }
+
+        public InteractionState DefaultInteraction { get; set; }
+        public ModifierKeys DragModifier { get; set; }
+        public ModifierKeys PanModifier { get; set; }
+
         /// <summary>Shows the whole plot again.</summary>
         public void ResetZoom()
         {

@@ -16,6 +16,7 @@ namespace Infragistics.Win.DataVisualization
         public bool UseBezierCurve { get; set; }
         public bool UseUnselectedStyle { get; set; }
         public int TransitionDuration { get; set; }
+        public bool IsInverted { get; set; }
         public double FontSize { get; set; }
         public Point UpperBezierControlPoint { get; set; }
         public Point LowerBezierControlPoint { get; set; }

@@ -15,7 +15,9 @@ namespace Infragistics.Win.DataVisualization
         public double MinimumValue { get; set; }
         public double MaximumValue { get; set; }
         public Brush ScaleBrush { get; set; }
+        public double FontSize { get; set; }
         public double LabelExtent { get; set; }
+        public double LabelInterval { get; set; }
         public double TickStrokeThickness { get; set; }
         public int MinorTickCount { get; set; }
         public double MinorTickStrokeThickness { get; set; }

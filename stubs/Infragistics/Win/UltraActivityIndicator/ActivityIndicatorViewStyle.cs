@@ -6,5 +6,6 @@ namespace Infragistics.Win.UltraActivityIndicator
 		Default,
 		Standard,
 		WindowsVista,
+		Progress_50,
 	}
 }

@@ -7,5 +7,6 @@ namespace Infragistics.Win.UltraWinEditors
 		public Appearance DecrementButtonAppearance { get; } = new Appearance();
 		public DefaultableBoolean ShowIncrementButtons { get; set; }
 		public DefaultableBoolean ShowMinMaxButtons { get; set; }
+		public System.Drawing.Size ButtonSize { get; set; }
 	}
 }

@@ -65,6 +65,7 @@ namespace Infragistics.Win.UltraWinEditors
 			base.Value = next >= this.minValue ? next : this.SpinWrap ? this.maxValue : this.minValue;
 		}
 		public string MaskInput { get; set; }
+		public Infragistics.Win.UltraWinMaskedEdit.MaskMode MaskDisplayMode { get; set; }
 		public char PromptChar { get; set; }
 		public ButtonDisplayStyle SpinButtonDisplayStyle { get; set; }
 		public ButtonAlignment SpinButtonAlignment { get; set; }

@@ -40,9 +40,16 @@ namespace Infragistics.Win.UltraWinEditors
             }
             set
             {
+                // While the designer initializes the set its items may come after the index: kept until EndInit.
+                if (this.initializing && value >= this.items.Count)
+                {
+                    this.pendingCheckedIndex = value;
+                    return;
+                }
                 if (value < -1 || value >= this.items.Count || value == this.checkedIndex)
                     return;
                 this.checkedIndex = value;
+                this.Invalidate();
                 if (this.ValueChanged != null)
                     this.ValueChanged(this, System.EventArgs.Empty);
             }
@@ -95,7 +102,63 @@ namespace Infragistics.Win.UltraWinEditors
 
         public DefaultableBoolean UseFlatMode { get; set; }
 
-        public void BeginInit() { }
-        public void EndInit() { }
+        private bool initializing;
+        private int pendingCheckedIndex = -2;
+
+        public void BeginInit()
+        {
+            this.initializing = true;
+        }
+
+        /// <summary>Checks the item whose index was set before the items were added (without raising ValueChanged).</summary>
+        public void EndInit()
+        {
+            this.initializing = false;
+            if (this.pendingCheckedIndex >= 0 && this.pendingCheckedIndex < this.items.Count)
+                this.checkedIndex = this.pendingCheckedIndex;
+            this.pendingCheckedIndex = -2;
+            this.Invalidate();
+        }
+
+        // Plain drawing: the items top to bottom, each a radio button and its text; a click checks an item.
+        private int ItemHeight
+        {
+            get { return System.Math.Max(this.Font.Height, 13) + 2; }
+        }
+
+        /// <summary>The bounds of the item's line (from ItemOrigin, ItemSpacingVertical apart).</summary>
+        internal Rectangle GetItemBounds(int index)
+        {
+            int top = this.ItemOrigin.Y + index * (this.ItemHeight + this.ItemSpacingVertical);
+            return new Rectangle(this.ItemOrigin.X, top, System.Math.Max(0, this.ClientSize.Width - this.ItemOrigin.X), this.ItemHeight);
+        }
+
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            base.OnPaint(e);
+            for (int i = 0; i < this.items.Count; i++)
+            {
+                Rectangle line = this.GetItemBounds(i);
+                Rectangle glyph = new Rectangle(line.X + 1, line.Y + (line.Height - 13) / 2, 13, 13);
+                ControlPaint.DrawRadioButton(e.Graphics, glyph, (i == this.CheckedIndex ? ButtonState.Checked : ButtonState.Normal) | ButtonState.Flat);
+                Rectangle text = new Rectangle(glyph.Right + 4 + this.TextIndentation, line.Y, System.Math.Max(0, line.Right - glyph.Right - 4 - this.TextIndentation), line.Height);
+                TextRenderer.DrawText(e.Graphics, this.items[i].DisplayText ?? (this.items[i].DataValue != null ? this.items[i].DataValue.ToString() : string.Empty), this.Font, text, this.Enabled ? this.ForeColor : SystemColors.GrayText,
+                    TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix);
+            }
+        }
+
+        /// <summary>A left press on an item's line checks the item.</summary>
+        protected override void OnMouseDown(MouseEventArgs e)
+        {
+            base.OnMouseDown(e);
+            if (e.Button != MouseButtons.Left)
+                return;
+            for (int i = 0; i < this.items.Count; i++)
+                if (this.GetItemBounds(i).Contains(e.Location))
+                {
+                    this.CheckedIndex = i;
+                    return;
+                }
+        }
     }
 }

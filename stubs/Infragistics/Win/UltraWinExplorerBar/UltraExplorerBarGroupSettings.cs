@@ -14,6 +14,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public int ContainerHeight { get; set; }
 		public DefaultableBoolean AllowDrag { get; set; }
 		public DefaultableBoolean ShowExpansionIndicator { get; set; }
+		public DefaultableBoolean HeaderVisible { get; set; }
 		public ItemAreaInnerMargins ItemAreaInnerMargins { get; } = new ItemAreaInnerMargins();
 		public ItemAreaOuterMargins ItemAreaOuterMargins { get; } = new ItemAreaOuterMargins();
 	}

@@ -9,6 +9,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		Office2000,
 		Office2003,
 		Office2007,
-		OutlookExpress
+		OutlookExpress,
+		Vista
 	}
 }

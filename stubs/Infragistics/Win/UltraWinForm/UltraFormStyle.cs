@@ -19,5 +19,8 @@ namespace Infragistics.Win.UltraWinForm
         Office2010,
         Format39,
         Flat,
+        SystemNormal,
+        OpenOffice,
+        Glossy,
     }
 }

@@ -29,6 +29,11 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
+		public object DataSource { get; set; }
+		public string DisplayMember { get; set; }
+		public string ValueMember { get; set; }
+		public Infragistics.Win.AutoCompleteMode AutoCompleteMode { get; set; }
+
 		public void BeginInit()
 		{
 		}

@@ -738,6 +738,17 @@ namespace Infragistics.Win.UltraWinGrid
 							TextRenderer.DrawText(e.Graphics, cell.Text, this.Font, button, SystemColors.ControlText, flags | TextFormatFlags.HorizontalCenter);
 						continue;
 					}
+					ProgressBar progressEditor = bounds.Key.EditorComponent as ProgressBar;
+					if (progressEditor != null && cell.Value is IConvertible && !(cell.Value is string) && progressEditor.Maximum > progressEditor.Minimum)
+					{
+						// A progress bar editor shows the number as a filled bar with its percentage.
+						double fraction = Math.Max(0, Math.Min(1, (Convert.ToDouble(cell.Value) - progressEditor.Minimum) / (progressEditor.Maximum - progressEditor.Minimum)));
+						Rectangle bar = Rectangle.Inflate(cellBounds, -2, -2);
+						e.Graphics.DrawRectangle(SystemPens.ControlDark, bar.X, bar.Y, bar.Width - 1, bar.Height - 1);
+						e.Graphics.FillRectangle(SystemBrushes.Highlight, bar.X + 1, bar.Y + 1, (int)((bar.Width - 2) * fraction), bar.Height - 2);
+						TextRenderer.DrawText(e.Graphics, ((int)Math.Round(fraction * 100)) + "%", this.Font, bar, SystemColors.ControlText, flags | TextFormatFlags.HorizontalCenter);
+						continue;
+					}
 					TextRenderer.DrawText(e.Graphics, cell.Text, this.Font, textBounds, highlighted ? SystemColors.HighlightText : this.ForeColor, flags);
 				}
 				if (row != null)

@@ -49,7 +49,7 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
-		/// <summary>The display text of the column's value list item for the value, else the value as text.</summary>
+		/// <summary>The display text of the column's value list item for the value (or of the item of its editor control: combo editor, option set), else the value as text.</summary>
 		public string Text
 		{
 			get
@@ -62,6 +62,11 @@ namespace Infragistics.Win.UltraWinGrid
 					if (index >= 0)
 						return text;
 				}
+				ValueListItemsCollection editorItems = this.Column.EditorComponentItems;
+				if (editorItems != null)
+					foreach (ValueListItem item in editorItems)
+						if (object.Equals(item.DataValue, value))
+							return item.DisplayText;
 				return value == null ? string.Empty : value.ToString();
 			}
 		}

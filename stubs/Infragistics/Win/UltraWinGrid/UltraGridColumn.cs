@@ -66,6 +66,19 @@ namespace Infragistics.Win.UltraWinGrid
 		public int MinWidth { get; set; }
 		public int MaxWidth { get; set; }
 		public System.ComponentModel.Component EditorComponent { get; set; }
+
+		/// <summary>The items of the column's editor control when it has a list (combo editor, option set), else null.</summary>
+		internal ValueListItemsCollection EditorComponentItems
+		{
+			get
+			{
+				UltraWinEditors.UltraComboEditor combo = this.EditorComponent as UltraWinEditors.UltraComboEditor;
+				if (combo != null)
+					return combo.Items;
+				UltraWinEditors.UltraOptionSet optionSet = this.EditorComponent as UltraWinEditors.UltraOptionSet;
+				return optionSet != null ? optionSet.Items : null;
+			}
+		}
 		public System.Windows.Forms.Control EditorControl { get; set; }
 		public CellClickAction CellClickAction { get; set; }
 		public DefaultableBoolean FilterClearButtonVisible { get; set; }

@@ -22,5 +22,13 @@ namespace Infragistics.Win.UltraWinSchedule
 			set { this.appearance = value; }
 		}
 		public Owner Owner { get; set; }
+		/// <summary>The key of the data row the note was made from.</summary>
+		public object DataKey { get; set; }
+
+		/// <summary>The day the note is on.</summary>
+		public Day Day
+		{
+			get { return new Day(this.Date); }
+		}
 	}
 }

@@ -34,6 +34,48 @@ namespace Infragistics.Win.UltraWinSchedule
 			return owner;
 		}
 
+		/// <summary>Walks the owners (a snapshot, so the collection may change meanwhile).</summary>
+		public new OwnerEnumerator GetEnumerator()
+		{
+			return new OwnerEnumerator(new System.Collections.Generic.List<Owner>(this));
+		}
+
+		/// <summary>Walks a list of owners.</summary>
+		public class OwnerEnumerator : System.Collections.Generic.IEnumerator<Owner>
+		{
+			private readonly System.Collections.Generic.List<Owner> owners;
+			private int index = -1;
+
+			internal OwnerEnumerator(System.Collections.Generic.List<Owner> owners)
+			{
+				this.owners = owners;
+			}
+
+			public Owner Current
+			{
+				get { return this.owners[this.index]; }
+			}
+
+			object System.Collections.IEnumerator.Current
+			{
+				get { return this.Current; }
+			}
+
+			public bool MoveNext()
+			{
+				return ++this.index < this.owners.Count;
+			}
+
+			public void Reset()
+			{
+				this.index = -1;
+			}
+
+			public void Dispose()
+			{
+			}
+		}
+
 		/// <summary>Whether an owner has the key.</summary>
 		public bool Exists(string key)
 		{

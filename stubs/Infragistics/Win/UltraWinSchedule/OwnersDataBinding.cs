@@ -22,7 +22,10 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>The calendar the owners are made in.</summary>
 		internal UltraCalendarInfo CalendarInfo { get; set; }
 
-		public object DataSource { get; private set; }
+		private object dataSource;
+
+		/// <summary>The list of owner rows (a data set without a data member gives its first table); setting it makes the owners again.</summary>
+		public object DataSource { get { return this.dataSource; } set { this.dataSource = value; this.Bind(); } }
 		public string DataMember { get; private set; }
 
 		public string KeyMember { get { return this.keyMember; } set { this.keyMember = value; this.Bind(); } }
@@ -33,7 +36,7 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		public void SetDataBinding(object dataSource, string dataMember)
 		{
-			this.DataSource = dataSource;
+			this.dataSource = dataSource;
 			this.DataMember = dataMember;
 			this.Bind();
 		}
@@ -49,7 +52,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			UltraCalendarInfo calendar = this.CalendarInfo;
 			if (calendar == null || this.DataSource == null || string.IsNullOrEmpty(this.keyMember))
 				return;
-			IList list = ListBindingHelper.GetList(this.DataSource, this.DataMember) as IList;
+			IList list = NotesDataBinding.GetRows(this.DataSource, this.DataMember);
 			if (this.listWatched != null)
 				this.listWatched.ListChanged -= this.OnListChanged;
 			this.listWatched = list as IBindingList;

@@ -15,6 +15,9 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.selectedAppointments = new SelectedAppointmentsCollection(this);
 			this.DataBindingsForAppointments.CalendarInfo = this;
 			this.DataBindingsForOwners.CalendarInfo = this;
+			this.DataBindingsForNotes.CalendarInfo = this;
+			this.selectedNotes = new SelectedNotesCollection(this);
+			this.visibleOwners = new VisibleOwnersCollection(this);
 		}
 
 		private readonly SelectedAppointmentsCollection selectedAppointments;
@@ -161,21 +164,35 @@ namespace Infragistics.Win.UltraWinSchedule
 			get { return this.appointments; }
 		}
 
+		private readonly VisibleOwnersCollection visibleOwners;
+
 		/// <summary>The unassigned owner, then the other owners, that are visible.</summary>
-		public System.Collections.Generic.IEnumerable<Owner> VisibleOwners
+		public VisibleOwnersCollection VisibleOwners
 		{
-			get
-			{
-				if (this.owners.UnassignedOwner.Visible)
-					yield return this.owners.UnassignedOwner;
-				foreach (Owner owner in this.owners)
-					if (owner.Visible)
-						yield return owner;
-			}
+			get { return this.visibleOwners; }
 		}
 
 		public AppointmentsDataBinding DataBindingsForAppointments { get; } = new AppointmentsDataBinding();
 		public OwnersDataBinding DataBindingsForOwners { get; } = new OwnersDataBinding();
+		public NotesDataBinding DataBindingsForNotes { get; } = new NotesDataBinding();
+
+		/// <summary>The day the calendar's views show as active.</summary>
+		public Day ActiveDay { get; set; }
+
+		private readonly SelectedNotesCollection selectedNotes;
+
+		public event System.EventHandler AfterSelectedNotesChange;
+
+		public SelectedNotesCollection SelectedNotes
+		{
+			get { return this.selectedNotes; }
+		}
+
+		internal void OnAfterSelectedNotesChange()
+		{
+			if (this.AfterSelectedNotesChange != null)
+				this.AfterSelectedNotesChange(this, System.EventArgs.Empty);
+		}
 
 		public HolidaysCollection Holidays
 		{

@@ -7,5 +7,7 @@ namespace Infragistics.Win.UltraWinTabControl
 	public class SelectedTabChangedEventArgs : EventArgs
 	{
 		public UltraTab Tab { get; set; }
+		/// <summary>The tab selected before (null when none was).</summary>
+		public UltraTab PreviousSelectedTab { get; set; }
 	}
 }

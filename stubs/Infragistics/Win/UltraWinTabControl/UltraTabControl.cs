@@ -42,6 +42,13 @@ namespace Infragistics.Win.UltraWinTabControl
 			get { return this.Style; }
 		}
 
+		/// <summary>The stand-in's active tab is its selected tab (setting it raises ActiveTabChanged).</summary>
+		public UltraTab ActiveTab
+		{
+			get { return this.SelectedTab; }
+			set { this.SelectedTab = value; }
+		}
+
 		public override UltraTab SelectedTab
 		{
 			get { return this.selectedTab; }
@@ -49,13 +56,14 @@ namespace Infragistics.Win.UltraWinTabControl
 			{
 				if (this.selectedTab == value)
 					return;
+				UltraTab previous = this.selectedTab;
 				this.selectedTab = value;
 				this.ShowSelectedPage();
 				this.Invalidate();
 				if (this.ActiveTabChanged != null)
 					this.ActiveTabChanged(this, new ActiveTabChangedEventArgs { Tab = value });
 				if (this.SelectedTabChanged != null)
-					this.SelectedTabChanged(this, new SelectedTabChangedEventArgs { Tab = value });
+					this.SelectedTabChanged(this, new SelectedTabChangedEventArgs { Tab = value, PreviousSelectedTab = previous });
 			}
 		}
 

@@ -41,5 +41,12 @@ namespace Infragistics.Win.UltraWinToolbars
         RoundedSize4,
         WindowRegion,
         RibbonWindow,
+        TitleBar,
+        TitleBarContainsToolbarsAndMenus,
+        AllAppearancesOnTitleBar,
+        RibbonMode,
+        RoundedFixed,
+        RoundedTab,
+        PopupForm,
     }
 }

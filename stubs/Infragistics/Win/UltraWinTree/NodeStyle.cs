@@ -7,5 +7,7 @@ namespace Infragistics.Win.UltraWinTree
 		Standard,
 		CheckBox,
 		CheckBoxTriState,
+		OptionButton,
+		Synchronized,
 	}
 }

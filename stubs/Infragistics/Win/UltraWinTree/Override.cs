@@ -19,11 +19,21 @@ namespace Infragistics.Win.UltraWinTree
 		public Size ImageSize { get; set; }
 		public SelectType SelectionType { get; set; }
 		public NodeStyle NodeStyle { get; set; }
+		public ShowExpansionIndicator ShowExpansionIndicator { get; set; }
 		public NodeDoubleClickAction NodeDoubleClickAction { get; set; }
 		public TipStyleNode TipStyleNode { get; set; }
 		public DefaultableBoolean Multiline { get; set; }
 		public int MaxLabelWidth { get; set; }
 		public CellClickAction CellClickAction { get; set; }
+		public int MaxLabelHeight { get; set; }
+		public int NodeSpacingBefore { get; set; }
+		public int NodeSpacingAfter { get; set; }
+		public UIElementBorderStyle BorderStyleNode { get; set; }
+		/// <summary>Whether nodes show and edit their text through their Editor.</summary>
+		public DefaultableBoolean UseEditor { get; set; }
+		public ShowEditorButtons ShowEditorButtons { get; set; }
+		/// <summary>The editor of the nodes (null: plain text).</summary>
+		public EmbeddableEditorBase Editor { get; set; }
 
 		private Appearance activeNodeAppearance;
 

@@ -24,9 +24,11 @@ namespace Infragistics.Win.UltraWinTree
 		public event EventHandler<AfterCheckSynchronizationCompleteEventArgs> AfterCheckSynchronizationComplete;
 		public event EventHandler SelectionDragStart;
 		public event AfterNodeSelectEventHandler AfterSelect;
-		public event EventHandler<NodeEventArgs> AfterActivate;
+		public event AfterNodeChangedEventHandler AfterActivate;
 		/// <summary>Raised for a node whose CheckedState was set.</summary>
-		public event EventHandler<NodeEventArgs> AfterCheck;
+		public event AfterNodeChangedEventHandler AfterCheck;
+		/// <summary>Raised when a node's label edit was committed (its Text holds the new text).</summary>
+		public event AfterNodeChangedEventHandler AfterLabelEdit;
 
 		internal void OnAfterCheck(UltraTreeNode node)
 		{
@@ -145,6 +147,22 @@ namespace Infragistics.Win.UltraWinTree
 		public UltraTreeNode GetNodeFromPoint(Point point)
 		{
 			return this.GetNodeFromPoint(point.X, point.Y);
+		}
+
+		/// <summary>Expands every node of the tree.</summary>
+		public void ExpandAll()
+		{
+			Expand(this.nodes);
+		}
+
+		private static void Expand(TreeNodesCollection nodes)
+		{
+			foreach (UltraTreeNode node in nodes)
+			{
+				node.Expanded = true;
+				if (node.HasNodes)
+					Expand(node.Nodes);
+			}
 		}
 
 		public UltraTreeNode GetNodeByKey(string key)
@@ -356,18 +374,327 @@ namespace Infragistics.Win.UltraWinTree
 			get { return this.Font.Height + 4; }
 		}
 
-		/// <summary>The root nodes and the children of expanded nodes, top to bottom; each one's Bounds is set to its line.</summary>
+		/// <summary>The root nodes and the children of expanded nodes, top to bottom; each one's Bounds is set to its line (its spacing, label and editor height).</summary>
 		private List<UltraTreeNode> GetVisibleNodes()
 		{
 			List<UltraTreeNode> visible = new List<UltraTreeNode>();
 			AddVisibleNodes(this.nodes, visible);
-			this.scrollOffset = Math.Max(0, Math.Min(this.scrollOffset, visible.Count * this.NodeHeight - this.ClientSize.Height));
+			int[] heights = new int[visible.Count];
+			int total = 0;
+			for (int i = 0; i < visible.Count; i++)
+			{
+				heights[i] = this.GetNodeSpacingBefore(visible[i]) + this.GetLabelHeight(visible[i]) + this.GetNodeSpacingAfter(visible[i]);
+				total += heights[i];
+			}
+			this.scrollOffset = Math.Max(0, Math.Min(this.scrollOffset, total - this.ClientSize.Height));
+			int top = -this.scrollOffset;
 			for (int i = 0; i < visible.Count; i++)
 			{
 				int indent = visible[i].Level * NodeIndent;
-				visible[i].Bounds = new Rectangle(indent, i * this.NodeHeight - this.scrollOffset, Math.Max(0, this.ClientSize.Width - indent), this.NodeHeight);
+				visible[i].Bounds = new Rectangle(indent, top, Math.Max(0, this.ClientSize.Width - indent), heights[i]);
+				top += heights[i];
 			}
 			return visible;
+		}
+
+		private int GetNodeSpacingBefore(UltraTreeNode node)
+		{
+			return Math.Max(0, this.ResolveSetting(node, o => o.NodeSpacingBefore, 0));
+		}
+
+		private int GetNodeSpacingAfter(UltraTreeNode node)
+		{
+			return Math.Max(0, this.ResolveSetting(node, o => o.NodeSpacingAfter, 0));
+		}
+
+		/// <summary>The editor the node shows its text through: its resolved Editor while UseEditor resolves to True, else null.</summary>
+		internal EmbeddableEditorBase GetNodeEditor(UltraTreeNode node)
+		{
+			if (this.ResolveSetting(node, o => o.UseEditor, DefaultableBoolean.Default) != DefaultableBoolean.True)
+				return null;
+			return this.ResolveSetting<EmbeddableEditorBase>(node, o => o.Editor, null);
+		}
+
+		/// <summary>The size an editor that draws its own element asks for the node, else empty.</summary>
+		private Size GetEditorElementSize(UltraTreeNode node)
+		{
+			EmbeddableEditorBase editor = this.GetNodeEditor(node);
+			if (editor == null || editor.GetEmbeddableElement(this.RootElement, editor.DefaultOwner, node, false, false, true, false, null) == null)
+				return Size.Empty;
+			return editor.GetSizeFor(editor.DefaultOwner, node);
+		}
+
+		private int GetLabelHeight(UltraTreeNode node)
+		{
+			Size editorSize = this.GetEditorElementSize(node);
+			if (editorSize.Height > 0)
+				return editorSize.Height;
+			if (this.ResolveSetting(node, o => o.Multiline, DefaultableBoolean.Default) == DefaultableBoolean.True)
+			{
+				int maxWidth = this.ResolveSetting(node, o => o.MaxLabelWidth, 0);
+				int maxHeight = this.ResolveSetting(node, o => o.MaxLabelHeight, 0);
+				Size size = TextRenderer.MeasureText(this.GetDisplayText(node), this.Font, new Size(maxWidth > 0 ? maxWidth : int.MaxValue, 0), TextFormatFlags.WordBreak | TextFormatFlags.NoPrefix);
+				int height = size.Height + 4;
+				return Math.Max(this.NodeHeight, maxHeight > 0 ? Math.Min(height, maxHeight) : height);
+			}
+			return this.NodeHeight;
+		}
+
+		/// <summary>The node's text as its editor shows it: a value-list item's text for its value, or the owner mask's leading literal text before the value.</summary>
+		internal string GetDisplayText(UltraTreeNode node)
+		{
+			string text = node.Text ?? string.Empty;
+			EmbeddableEditorBase editor = this.GetNodeEditor(node);
+			EmbeddableEditorOwnerBase owner = editor != null ? editor.DefaultOwner : null;
+			if (owner == null)
+				return text;
+			ValueList list = owner.GetValueList(node) as ValueList;
+			if (list != null)
+			{
+				foreach (ValueListItem item in list.ValueListItems)
+					if (item.DataValue != null && item.DataValue.ToString() == text)
+						return item.DisplayText;
+				return text;
+			}
+			string prefix = this.GetMaskPrefix(node);
+			return prefix.Length > 0 && !text.StartsWith(prefix, StringComparison.Ordinal) ? prefix + text : text;
+		}
+
+		/// <summary>The literal characters at the start of the mask the node's editor owner gives (escaped characters taken as they are), when the display includes literals.</summary>
+		private string GetMaskPrefix(UltraTreeNode node)
+		{
+			EmbeddableEditorBase editor = this.GetNodeEditor(node);
+			if (!(editor is EditorWithMask) || editor.DefaultOwner == null)
+				return string.Empty;
+			string mask;
+			UltraWinMaskedEdit.MaskMode dataMode, displayMode, clipMode;
+			editor.DefaultOwner.GetMaskInfo(node, out mask, out dataMode, out displayMode, out clipMode);
+			if (string.IsNullOrEmpty(mask) || displayMode == UltraWinMaskedEdit.MaskMode.Raw)
+				return string.Empty;
+			System.Text.StringBuilder prefix = new System.Text.StringBuilder();
+			for (int i = 0; i < mask.Length; i++)
+			{
+				char c = mask[i];
+				if (c == '\\' && i + 1 < mask.Length)
+					prefix.Append(mask[++i]);
+				else if ("#9Aa&C?nmdyhs{<>$".IndexOf(c) >= 0)
+					break;
+				else
+					prefix.Append(c);
+			}
+			return prefix.ToString();
+		}
+
+		private UIElement rootElement;
+		private readonly Dictionary<UltraTreeNode, EmbeddableUIElementBase> editorElements = new Dictionary<UltraTreeNode, EmbeddableUIElementBase>();
+
+		/// <summary>The element covering the tree, the parent of the editors' elements.</summary>
+		private UIElement RootElement
+		{
+			get
+			{
+				if (this.rootElement == null)
+					this.rootElement = new TreeUIElement(this);
+				this.rootElement.Rect = this.ClientRectangle;
+				return this.rootElement;
+			}
+		}
+
+		private sealed class TreeUIElement : ControlUIElementBase
+		{
+			public TreeUIElement(UltraTree tree) : base(tree, tree, false)
+			{
+			}
+		}
+
+		/// <summary>The area of the node's label (or of its editor's element) within its line.</summary>
+		internal Rectangle GetLabelBounds(UltraTreeNode node)
+		{
+			Rectangle line = node.Bounds;
+			Rectangle checkBox = GetCheckBoxBounds(node);
+			int textX = line.X + NodeIndent + (checkBox.IsEmpty ? 0 : checkBox.Width + 3);
+			int top = line.Y + this.GetNodeSpacingBefore(node);
+			int height = Math.Max(0, line.Height - this.GetNodeSpacingBefore(node) - this.GetNodeSpacingAfter(node));
+			Size editorSize = this.GetEditorElementSize(node);
+			if (editorSize.Width > 0)
+				return new Rectangle(textX, top, editorSize.Width, height);
+			int maxWidth = this.ResolveSetting(node, o => o.MaxLabelWidth, 0);
+			bool multiline = this.ResolveSetting(node, o => o.Multiline, DefaultableBoolean.Default) == DefaultableBoolean.True;
+			Size textSize = TextRenderer.MeasureText(this.GetDisplayText(node), this.Font, new Size(multiline && maxWidth > 0 ? maxWidth : int.MaxValue, 0), (multiline ? TextFormatFlags.WordBreak : TextFormatFlags.SingleLine) | TextFormatFlags.NoPrefix);
+			int width = textSize.Width + 4 + (this.ShowsEditorButton(node) ? 16 : 0);
+			if (maxWidth > 0)
+				width = Math.Min(width, maxWidth);
+			return new Rectangle(textX, top, Math.Max(0, Math.Min(width, this.ClientSize.Width - textX)), height);
+		}
+
+		/// <summary>A drop-down button is shown for list and date editors when ShowEditorButtons resolves to Always.</summary>
+		private bool ShowsEditorButton(UltraTreeNode node)
+		{
+			EmbeddableEditorBase editor = this.GetNodeEditor(node);
+			return (editor is EditorWithCombo || editor is DateTimeEditor)
+				&& this.ResolveSetting(node, o => o.ShowEditorButtons, ShowEditorButtons.Default) == ShowEditorButtons.Always;
+		}
+
+		/// <summary>The node's resolved appearance: its own, its level's, then the tree's node appearance (selected nodes take the selected appearance first).</summary>
+		internal void ResolveNodeAppearance(UltraTreeNode node, ref AppearanceData appearance, ref AppearancePropFlags requestedProps)
+		{
+			Override levelOverride = this.nodeLevelOverrides.Find(node.Level);
+			foreach (Override o in new[] { node.HasOverride ? node.Override : null, levelOverride, this.treeOverride })
+			{
+				if (o == null)
+					continue;
+				if (node.Selected)
+					AppearanceData.Merge(ref appearance, o.SelectedNodeAppearance, ref requestedProps);
+				AppearanceData.Merge(ref appearance, o.NodeAppearance, ref requestedProps);
+			}
+			if (node.Selected && (requestedProps & AppearancePropFlags.BackColor) != 0)
+			{
+				appearance.BackColor = SystemColors.Highlight;
+				requestedProps &= ~AppearancePropFlags.BackColor;
+				if (appearance.ForeColor.IsEmpty)
+					appearance.ForeColor = SystemColors.HighlightText;
+			}
+			if ((requestedProps & AppearancePropFlags.ForeColor) != 0 && appearance.ForeColor.IsEmpty)
+				appearance.ForeColor = this.ForeColor;
+			requestedProps &= ~(AppearancePropFlags.ForeColor | AppearancePropFlags.BorderColor);
+		}
+
+		internal UIElementBorderStyle ResolveBorderStyleNode(UltraTreeNode node)
+		{
+			return this.ResolveSetting(node, o => o.BorderStyleNode, UIElementBorderStyle.Default);
+		}
+
+		internal bool IsLabelEditable(UltraTreeNode node)
+		{
+			return this.ResolveSetting(node, o => o.LabelEdit, DefaultableBoolean.Default) == DefaultableBoolean.True;
+		}
+
+		// Label editing: a text box (a drop-down list for a value-list editor) over the label.
+		private Control labelEditor;
+		private UltraTreeNode editNode;
+		private ValueList editList;
+
+		internal UltraTreeNode EditNode
+		{
+			get { return this.editNode; }
+		}
+
+		/// <summary>Starts editing the node's label when its LabelEdit resolves to True; false otherwise.</summary>
+		internal bool BeginLabelEdit(UltraTreeNode node)
+		{
+			if (this.editNode != null)
+				this.EndLabelEdit(false);
+			if (node == null || node.Control != this || !this.IsLabelEditable(node))
+				return false;
+			this.EnsureVisible(node);
+			Rectangle label = this.GetLabelBounds(node);
+			EmbeddableEditorBase editor = this.GetNodeEditor(node);
+			this.editList = editor != null && editor.DefaultOwner != null ? editor.DefaultOwner.GetValueList(node) as ValueList : null;
+			if (this.editList != null)
+			{
+				ComboBox combo = new ComboBox { DropDownStyle = ComboBoxStyle.DropDownList };
+				foreach (ValueListItem item in this.editList.ValueListItems)
+					combo.Items.Add(item.DisplayText);
+				combo.SelectedItem = this.GetDisplayText(node);
+				this.labelEditor = combo;
+			}
+			else
+			{
+				bool multiline = this.ResolveSetting(node, o => o.Multiline, DefaultableBoolean.Default) == DefaultableBoolean.True;
+				this.labelEditor = new TextBox { Text = this.GetDisplayText(node), Multiline = multiline, BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle };
+			}
+			this.labelEditor.Font = this.Font;
+			this.labelEditor.Bounds = new Rectangle(label.X, label.Y, Math.Max(label.Width, 150), Math.Max(label.Height, this.labelEditor.PreferredSize.Height));
+			this.labelEditor.KeyDown += this.OnLabelEditorKeyDown;
+			this.labelEditor.LostFocus += this.OnLabelEditorLostFocus;
+			this.editNode = node;
+			this.Controls.Add(this.labelEditor);
+			this.labelEditor.Focus();
+			return true;
+		}
+
+		/// <summary>Ends the label edit; unless cancelled the node takes the edited text (a list item's value as text) and AfterLabelEdit is raised.</summary>
+		internal void EndLabelEdit(bool cancel)
+		{
+			UltraTreeNode node = this.editNode;
+			Control editorControl = this.labelEditor;
+			if (node == null)
+				return;
+			this.editNode = null;
+			this.labelEditor = null;
+			editorControl.LostFocus -= this.OnLabelEditorLostFocus;
+			if (!cancel)
+			{
+				ComboBox combo = editorControl as ComboBox;
+				if (combo != null)
+				{
+					if (combo.SelectedIndex >= 0)
+					{
+						object value = this.editList.ValueListItems[combo.SelectedIndex].DataValue;
+						node.Text = value != null ? value.ToString() : null;
+					}
+				}
+				else
+				{
+					node.Text = editorControl.Text;
+				}
+			}
+			this.Controls.Remove(editorControl);
+			editorControl.Dispose();
+			this.Invalidate();
+			if (!cancel && this.AfterLabelEdit != null)
+				this.AfterLabelEdit(this, new NodeEventArgs(node));
+		}
+
+		/// <summary>The control the label is being edited in, or null.</summary>
+		internal Control LabelEditor
+		{
+			get { return this.labelEditor; }
+		}
+
+		private void OnLabelEditorKeyDown(object sender, KeyEventArgs e)
+		{
+			if (e.KeyCode == Keys.Escape)
+			{
+				e.Handled = true;
+				this.EndLabelEdit(true);
+			}
+			else if (e.KeyCode == Keys.Enter && !(e.Shift && sender is TextBox && ((TextBox)sender).Multiline))
+			{
+				e.Handled = true;
+				e.SuppressKeyPress = true;
+				this.EndLabelEdit(false);
+			}
+		}
+
+		private void OnLabelEditorLostFocus(object sender, EventArgs e)
+		{
+			if (sender == this.labelEditor && !(sender is ComboBox && ((ComboBox)sender).DroppedDown))
+				this.EndLabelEdit(false);
+		}
+
+		/// <summary>Scrolls so that the node's line is inside the tree.</summary>
+		private void EnsureVisible(UltraTreeNode node)
+		{
+			this.GetVisibleNodes();
+			if (node.Bounds.Top < 0)
+				this.scrollOffset += node.Bounds.Top;
+			else if (node.Bounds.Bottom > this.ClientSize.Height)
+				this.scrollOffset += Math.Min(node.Bounds.Top, node.Bounds.Bottom - this.ClientSize.Height);
+			this.GetVisibleNodes();
+		}
+
+		protected override bool IsInputKey(Keys keyData)
+		{
+			return keyData == Keys.F2 || base.IsInputKey(keyData);
+		}
+
+		/// <summary>F2 edits the active node's label.</summary>
+		protected override void OnKeyDown(KeyEventArgs e)
+		{
+			base.OnKeyDown(e);
+			if (e.KeyCode == Keys.F2 && this.activeNode != null)
+				e.Handled = this.BeginLabelEdit(this.activeNode);
 		}
 
 		private static void AddVisibleNodes(TreeNodesCollection nodes, List<UltraTreeNode> visible)
@@ -393,7 +720,7 @@ namespace Infragistics.Win.UltraWinTree
 		}
 
 		/// <summary>The node's own setting, then its level's, then the tree's.</summary>
-		private T ResolveSetting<T>(UltraTreeNode node, Func<Override, T> setting, T defaultValue)
+		internal T ResolveSetting<T>(UltraTreeNode node, Func<Override, T> setting, T defaultValue)
 		{
 			foreach (Override o in new[] { node.HasOverride ? node.Override : null, this.nodeLevelOverrides.Find(node.Level), this.treeOverride })
 			{
@@ -428,14 +755,48 @@ namespace Infragistics.Win.UltraWinTree
 					else
 						ControlPaint.DrawCheckBox(e.Graphics, checkBox, (node.CheckedState == CheckState.Checked ? ButtonState.Checked : ButtonState.Normal) | ButtonState.Flat);
 				}
-				int textX = line.X + NodeIndent + (checkBox.IsEmpty ? 0 : checkBox.Width + 3);
-				string text = node.Text ?? string.Empty;
-				Size textSize = TextRenderer.MeasureText(text, this.Font);
-				Rectangle label = new Rectangle(textX, line.Y, Math.Max(0, Math.Min(textSize.Width + 4, this.ClientSize.Width - textX)), line.Height);
-				bool selected = node.Selected;
-				if (selected)
-					e.Graphics.FillRectangle(SystemBrushes.Highlight, label);
-				TextRenderer.DrawText(e.Graphics, text, this.Font, label, selected ? SystemColors.HighlightText : this.ForeColor, TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix);
+				Rectangle label = this.GetLabelBounds(node);
+				EmbeddableEditorBase editor = this.GetNodeEditor(node);
+				EmbeddableUIElementBase previous;
+				this.editorElements.TryGetValue(node, out previous);
+				EmbeddableUIElementBase element = editor != null ? editor.GetEmbeddableElement(this.RootElement, editor.DefaultOwner, node, false, false, true, false, previous) : null;
+				if (element != null)
+				{
+					// An editor with an element of its own draws the node (its border, foreground and child elements).
+					this.editorElements[node] = element;
+					element.Rect = label;
+					element.DrawElement(e.Graphics);
+					continue;
+				}
+				string text = this.GetDisplayText(node);
+				AppearanceData appearance = new AppearanceData();
+				AppearancePropFlags requested = AppearancePropFlags.BackColor | AppearancePropFlags.ForeColor | AppearancePropFlags.BorderColor;
+				this.ResolveNodeAppearance(node, ref appearance, ref requested);
+				if (!appearance.BackColor.IsEmpty)
+				{
+					using (SolidBrush brush = new SolidBrush(appearance.BackColor))
+						e.Graphics.FillRectangle(brush, label);
+				}
+				UIElementBorderStyle borderStyle = this.ResolveBorderStyleNode(node);
+				if (borderStyle != UIElementBorderStyle.Default && borderStyle != UIElementBorderStyle.None && label.Width > 0 && label.Height > 0)
+				{
+					using (Pen pen = new Pen(appearance.BorderColor.IsEmpty ? SystemColors.ControlDark : appearance.BorderColor))
+					{
+						if (borderStyle == UIElementBorderStyle.Dotted)
+							pen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot;
+						e.Graphics.DrawRectangle(pen, label.X, label.Y, label.Width - 1, label.Height - 1);
+					}
+				}
+				Rectangle textBounds = label;
+				if (this.ShowsEditorButton(node))
+				{
+					Rectangle button = new Rectangle(label.Right - 16, label.Y + 1, 16, Math.Max(0, label.Height - 2));
+					ControlPaint.DrawComboButton(e.Graphics, button, ButtonState.Flat);
+					textBounds.Width = Math.Max(0, textBounds.Width - 16);
+				}
+				bool multiline = this.ResolveSetting(node, o => o.Multiline, DefaultableBoolean.Default) == DefaultableBoolean.True;
+				TextRenderer.DrawText(e.Graphics, text, this.Font, textBounds, appearance.ForeColor.IsEmpty ? this.ForeColor : appearance.ForeColor,
+					TextFormatFlags.Left | TextFormatFlags.NoPrefix | TextFormatFlags.EndEllipsis | (multiline ? TextFormatFlags.WordBreak | TextFormatFlags.Top : TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine));
 			}
 		}
 
@@ -458,6 +819,12 @@ namespace Infragistics.Win.UltraWinTree
 				}
 				else
 				{
+					// A click on the label of the node that is already active edits the label.
+					if (node == this.activeNode && e.Clicks == 1 && this.GetLabelBounds(node).Contains(e.Location) && this.BeginLabelEdit(node))
+					{
+						base.OnMouseDown(e);
+						return;
+					}
 					// The clicked node is active before its selection is announced, so AfterSelect handlers read it as ActiveNode.
 					this.ActiveNode = node;
 					if (this.ResolveSetting(node, o => o.SelectionType, SelectType.Default) != SelectType.None)

@@ -248,6 +248,57 @@ namespace Infragistics.Win.UltraWinTree
 			return false;
 		}
 
+		/// <summary>Expands the node and every node below it.</summary>
+		public void ExpandAll()
+		{
+			this.Expanded = true;
+			if (this.nodes != null)
+				foreach (UltraTreeNode child in this.nodes)
+					child.ExpandAll();
+			if (this.Control != null)
+				this.Control.Invalidate();
+		}
+
+		/// <summary>Fills the asked-for settings from the node's appearances (its own, its level's, the tree's; the selected appearance first while selected).</summary>
+		public void ResolveAppearance(ref AppearanceData appearance, ref AppearancePropFlags requestedProps)
+		{
+			UltraTree tree = this.Control;
+			if (tree != null)
+				tree.ResolveNodeAppearance(this, ref appearance, ref requestedProps);
+			else
+				AppearanceData.Merge(ref appearance, this.nodeOverride != null ? this.nodeOverride.NodeAppearance : null, ref requestedProps);
+		}
+
+		public UIElementBorderStyle BorderStyleNodeResolved
+		{
+			get
+			{
+				UltraTree tree = this.Control;
+				return tree != null ? tree.ResolveBorderStyleNode(this) : this.nodeOverride != null ? this.nodeOverride.BorderStyleNode : UIElementBorderStyle.Default;
+			}
+		}
+
+		/// <summary>Starts editing the label (when its LabelEdit resolves to True).</summary>
+		public void BeginEdit()
+		{
+			UltraTree tree = this.Control;
+			if (tree != null)
+				tree.BeginLabelEdit(this);
+		}
+
+		/// <summary>Ends editing the label, keeping the edited text unless cancelled.</summary>
+		public void EndEdit(bool cancel)
+		{
+			UltraTree tree = this.Control;
+			if (tree != null && tree.EditNode == this)
+				tree.EndLabelEdit(cancel);
+		}
+
+		public bool IsInEditMode
+		{
+			get { return this.Control != null && this.Control.EditNode == this; }
+		}
+
 		public void Remove()
 		{
 			if (this.ParentCollection != null)

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): statistics of a vector, computed by MathNet.Numerics.
+// Stand-in for the vendor control library (not its code): statistics of a vector; minimum, maximum and median computed by MathNet.Numerics.
 using System.Linq;
 using MathNet.Numerics.Statistics;
 
@@ -16,9 +16,12 @@ namespace Infragistics.Math
             return Statistics.Maximum(x.ToArray());
         }
 
+        // The sum over the count: exact where the sum is (MathNet's running mean can be off in the
+        // last bit, which tips rounding at a half, e.g. 54.25 to one decimal).
         public static double Mean(Vector x)
         {
-            return Statistics.Mean(x.ToArray());
+            double[] values = x.ToArray();
+            return values.Sum() / values.Length;
         }
 
         public static double Median(Vector x)
@@ -30,8 +33,8 @@ namespace Infragistics.Math
         public static double AverageDeviation(Vector x)
         {
             double[] values = x.ToArray();
-            double mean = Statistics.Mean(values);
-            return Statistics.Mean(values.Select(v => System.Math.Abs(v - mean)));
+            double mean = Mean(x);
+            return values.Select(v => System.Math.Abs(v - mean)).Sum() / values.Length;
         }
     }
 }

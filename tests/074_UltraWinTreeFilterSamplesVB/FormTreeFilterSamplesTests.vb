@@ -1,0 +1,80 @@
+Imports System.Reflection
+Imports Infragistics.Win.UltraWinTabControl
+Imports Infragistics.Win.UltraWinTree
+Imports UltraWinTree_Filter_Samples_VB
+Imports Xunit
+
+Public Class FormTreeFilterSamplesTests
+
+    Private Shared Function F(Of T As Control)(form As Form, name As String) As T
+        Return DirectCast(form.Controls.Find(name, True).Single(), T)
+    End Function
+
+    ' Shows the form and stops its first visual cue, so no cue form outlives the test.
+    Private Shared Function ShowForm() As FormTreeFilterSamples
+        Dim form As New FormTreeFilterSamples()
+        form.Show()
+        Dim timer = DirectCast(GetType(FormTreeFilterSamples).GetField("cueTimer", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form), Timer)
+        timer.Stop()
+        Return form
+    End Function
+
+    <Fact>
+    Public Sub Load_FillsTheBasicTree_AndDescribesTheFirstSample()
+        Using form = ShowForm()
+            Dim tree = F(Of UltraTree)(form, "treeDrawBasic")
+            Assert.Equal(4, tree.Nodes.Count)
+            Assert.Equal("WAYCOOL Wilson Pickett", tree.Nodes(2).Text)
+            Assert.Equal(UltraWinTree_Filter_Samples_VB.My.Resources.DrawBasicLabel, F(Of Control)(form, "lblDraw").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FilterCheckBoxes_AssignAndRemoveTheirFilters()
+        Using form = ShowForm()
+            F(Of CheckBox)(form, "checkBoxCustomColorNodeTextDrawFilter").Checked = True
+            Assert.IsType(Of CustomColorNodeTextDrawFilter)(F(Of UltraTree)(form, "treeDrawBasic").DrawFilter)
+            F(Of CheckBox)(form, "checkBoxCustomColorNodeTextDrawFilter").Checked = False
+            Assert.Null(F(Of UltraTree)(form, "treeDrawBasic").DrawFilter)
+            F(Of CheckBox)(form, "checkBoxRemoveFocusRect").Checked = True
+            Assert.IsType(Of RemoveFocusRectangleDrawFilter)(F(Of UltraTree)(form, "treeRemoveFocusRect").DrawFilter)
+            F(Of CheckBox)(form, "checkBoxNoVerticalScrollbarCreationFilter").Checked = True
+            Assert.IsType(Of NoVerticalScrollbarCreationFilter)(F(Of UltraTree)(form, "treeCreationBasic").CreationFilter)
+            F(Of CheckBox)(form, "checkBoxSmallIndentCreationFilter").Checked = True
+            Assert.IsType(Of SmallIndentCreationFilter)(F(Of UltraTree)(form, "treeCreationSmallIndent").CreationFilter)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SwitchingTabs_ResetsTheSampleLeft_AndDescribesTheNewOne()
+        Using form = ShowForm()
+            form.ShowVisualCues = False
+            F(Of CheckBox)(form, "checkBoxCustomColorNodeTextDrawFilter").Checked = True
+            Dim tabs = F(Of UltraTabControl)(form, "tabControlDraw")
+            tabs.SelectedTab = tabs.Tabs("drawRemoveFocusRect")
+            Assert.Null(F(Of UltraTree)(form, "treeDrawBasic").DrawFilter)
+            Assert.False(F(Of CheckBox)(form, "checkBoxCustomColorNodeTextDrawFilter").Checked)
+            Assert.Equal(UltraWinTree_Filter_Samples_VB.My.Resources.DrawRemoveFocusRectLabel, F(Of Control)(form, "lblDraw").Text)
+            Assert.True(F(Of UltraTree)(form, "treeRemoveFocusRect").Nodes(0).Expanded)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VisualCueCheckBoxes_TurnCuesOffOnBothTabs()
+        Using form = ShowForm()
+            F(Of CheckBox)(form, "checkBoxShowVisualCuesDraw").Checked = False
+            Assert.False(form.ShowVisualCues)
+            Assert.False(F(Of CheckBox)(form, "checkBoxShowVisualCuesCreation").Checked)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CustomColorFilter_ColoursThePartsBetweenSeparatorsInTurn()
+        Dim filter As New CustomColorNodeTextDrawFilter({" "c}, {Color.Blue, Color.Red})
+        Dim parts = filter.GetColoredParts("COOL B.B. king")
+        Assert.Equal({"COOL ", "B.B. ", "king"}, parts.Select(Function(p) p.Key))
+        Assert.Equal({Color.Blue, Color.Red, Color.Blue}, parts.Select(Function(p) p.Value))
+        Assert.Throws(Of ArgumentException)(Function() New CustomColorNodeTextDrawFilter({" "c}, New Color() {}))
+    End Sub
+
+End Class

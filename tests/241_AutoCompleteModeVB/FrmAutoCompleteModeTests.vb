@@ -1,0 +1,56 @@
+Imports AutoCompleteMode_VB
+Imports Infragistics.Win
+Imports Xunit
+
+Public Class FrmAutoCompleteModeTests
+
+    Private Shared Function Find(Of T As Control)(form As Form, name As String) As T
+        Return DirectCast(form.Controls.Find(name, True).Single(), T)
+    End Function
+
+    Private Shared Function FruitColumnMode(form As frmAutoCompleteMode) As AutoCompleteMode
+        Return Find(Of Infragistics.Win.UltraWinGrid.UltraGrid)(form, "ultraGrid1").DisplayLayout.Bands(0).Columns("Fruit").AutoCompleteMode
+    End Function
+
+    <Fact>
+    Public Sub Load_BindsTheFruitsAndStartsInSuggestAppend()
+        Dim form As New frmAutoCompleteMode()
+        Try
+            form.Show()
+            Application.DoEvents()
+
+            Assert.True(Find(Of RadioButton)(form, "radioModeSuggestAppend").Checked)
+            Assert.Equal(AutoCompleteMode.SuggestAppend, Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(form, "ultraComboEditor1").AutoCompleteMode)
+            Assert.Equal(AutoCompleteMode.SuggestAppend, Find(Of Infragistics.Win.UltraWinGrid.UltraCombo)(form, "ultraCombo1").AutoCompleteMode)
+            Assert.Equal(AutoCompleteMode.SuggestAppend, FruitColumnMode(form))
+            Assert.Equal(42, DirectCast(Find(Of Infragistics.Win.UltraWinGrid.UltraCombo)(form, "ultraCombo1").DataSource, DataTable).Rows.Count)
+            Assert.Equal("None", Find(Of RadioButton)(form, "radioModeNone").Text)
+
+            ' The grid's fruit column stores the code and shows the name.
+            Dim list = DirectCast(Find(Of Infragistics.Win.UltraWinGrid.UltraGrid)(form, "ultraGrid1").DisplayLayout.Bands(0).Columns("Fruit").ValueList, ValueList)
+            Dim cherry = list.ValueListItems.Cast(Of ValueListItem)().Single(Function(i) CStr(i.DataValue) = "C1")
+            Assert.Equal("Cherry", cherry.DisplayText)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CheckingARadio_SetsItsModeOnTheComboEditorComboAndGridColumn()
+        Dim form As New frmAutoCompleteMode()
+        Try
+            form.Show()
+            Find(Of RadioButton)(form, "radioModeAppend").Checked = True
+            Assert.Equal(AutoCompleteMode.Append, Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(form, "ultraComboEditor1").AutoCompleteMode)
+            Assert.Equal(AutoCompleteMode.Append, Find(Of Infragistics.Win.UltraWinGrid.UltraCombo)(form, "ultraCombo1").AutoCompleteMode)
+            Assert.Equal(AutoCompleteMode.Append, FruitColumnMode(form))
+
+            Find(Of RadioButton)(form, "radioModeNone").Checked = True
+            Assert.Equal(AutoCompleteMode.None, FruitColumnMode(form))
+            Assert.False(Find(Of RadioButton)(form, "radioModeAppend").Checked)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+End Class
