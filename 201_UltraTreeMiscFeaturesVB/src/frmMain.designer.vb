@@ -1,5 +1,6 @@
 Option Explicit On
 Option Strict On
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmMain
     Inherits System.Windows.Forms.Form
 

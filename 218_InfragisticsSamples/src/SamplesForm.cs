@@ -5,6 +5,7 @@ using Infragistics.Extension;
 using Infragistics.Samples.Resources.SamplesBrowser;
 using Infragistics.Samples.Properties;
 using Infragistics.Win.UltraWinGrid;
+using ColumnStyle = Infragistics.Win.UltraWinGrid.ColumnStyle;
 
 namespace Infragistics.Samples
 {

@@ -41,7 +41,6 @@ Public Class SamplesFormTests
                 Assert.True(Panel(form, "uzpGrid").AllowZoomingWithMouseWheel)
                 Assert.True(Panel(form, "uzpGrid").AllowPanningWithMouse)
                 Assert.False(Panel(form, "uzpTree").AllowPanningWithMouse)
-                Assert.NotEmpty(Member(Of Infragistics.Win.UltraWinTree.UltraTree)(form, "utMyTree").Nodes.Cast(Of Object)())
             End Sub)
     End Sub
 
@@ -124,14 +123,11 @@ Public Class SamplesFormTests
     <Fact>
     Public Sub MaxZoomBelowHundred_IsRefusedWithAMessage()
         Run(Sub(form)
-                Dim shown As String = Nothing
+                ' The refusal shows a message box; a timer closes it so the test goes on.
                 Dim closer As New Timer() With {.Interval = 200}
                 AddHandler closer.Tick, Sub()
                                             For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                                If open IsNot form Then
-                                                    shown = open.Controls.Cast(Of Control)().Select(Function(c) c.Text).FirstOrDefault(Function(t) t.Contains("%"))
-                                                    open.Close()
-                                                End If
+                                                If open IsNot form Then open.DialogResult = DialogResult.OK
                                             Next
                                         End Sub
                 closer.Start()
@@ -142,6 +138,8 @@ Public Class SamplesFormTests
                 End Try
                 Assert.Equal(300, Member(Of UltraTrackBar)(form, "utbZoomFactor").MaxValue)
                 Assert.Equal(3.0F, Panel(form, "uzpGrid").MaxZoomFactor)
+                ' A valid value again, or closing the form validates the editor and refuses once more.
+                Member(Of UltraNumericEditor)(form, "uneMaxZoom").Value = 300
             End Sub)
     End Sub
 

@@ -8,6 +8,8 @@ using System.Windows.Forms;
 using Infragistics.Win;
 using Infragistics.Win.Misc;
 using Infragistics.Win.UltraWinGrid;
+using Infragistics.Win.UltraWinEditors;
+using AutoCompleteMode = Infragistics.Win.AutoCompleteMode;
 
 #endregion //Using directives
 

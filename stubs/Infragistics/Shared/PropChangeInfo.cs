@@ -19,5 +19,21 @@ namespace Infragistics.Shared
 		public object Source { get; private set; }
 		public Enum PropId { get; private set; }
 		public PropChangeInfo Trigger { get; private set; }
+
+		/// <summary>The first notice down the trigger chain (this one first) whose source is the object; with null, the notice the chain started from (the last one).</summary>
+		public PropChangeInfo FindTrigger(object source)
+		{
+			PropChangeInfo info = this;
+			if (source == null)
+			{
+				while (info.Trigger != null)
+					info = info.Trigger;
+				return info;
+			}
+			for (; info != null; info = info.Trigger)
+				if (info.Source == source)
+					return info;
+			return null;
+		}
 	}
 }

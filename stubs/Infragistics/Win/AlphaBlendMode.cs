@@ -3,6 +3,8 @@ namespace Infragistics.Win
 {
 	public enum AlphaBlendMode
 	{
-		Optimized
+		Optimized,
+		Disabled,
+		Standard,
 	}
 }

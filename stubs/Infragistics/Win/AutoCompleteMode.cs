@@ -3,10 +3,10 @@ namespace Infragistics.Win
 {
 	public enum AutoCompleteMode
 	{
+		Default,
+		None,
+		Append,
 		Suggest,
 		SuggestAppend,
-		Default,
-		Append,
-		None,
 	}
 }

@@ -6,6 +6,15 @@ namespace Infragistics.Win
 {
 	public class PropertyChangedEventArgs : EventArgs
 	{
+		public PropertyChangedEventArgs()
+		{
+		}
+
+		public PropertyChangedEventArgs(Infragistics.Shared.PropChangeInfo changeInfo)
+		{
+			this.ChangeInfo = changeInfo;
+		}
+
 		public Infragistics.Shared.PropChangeInfo ChangeInfo { get; set; }
 	}
 }

@@ -107,6 +107,12 @@ namespace Infragistics.Win
 			return this.PrimaryContext;
 		}
 
+		/// <summary>The first context of the type on this element or its parents.</summary>
+		public object GetContext(Type type)
+		{
+			return this.GetContext(type, true);
+		}
+
 		/// <summary>The first context of the type on this element, then (when asked) on its parents.</summary>
 		public object GetContext(Type type, bool checkParentElementContexts)
 		{

@@ -19,5 +19,6 @@ namespace Infragistics.Win
         Rounded4Thick,
         TwoColor,
         ThinSolid,
+        SolidShade3D,
     }
 }

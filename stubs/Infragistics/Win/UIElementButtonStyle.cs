@@ -15,5 +15,7 @@ namespace Infragistics.Win
         WindowsVistaButton,
         VisualStudio2005Toolbox,
         Office2010Button,
+        Borderless,
+        ToolbarButton,
     }
 }

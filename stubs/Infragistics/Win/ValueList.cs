@@ -22,6 +22,7 @@ namespace Infragistics.Win
 		public string Key { get; set; }
 		public Appearance AutoSuggestHighlightAppearance { get; } = new Appearance();
 		public Appearance AutoSuggestHighlightSelectedAppearance { get; } = new Appearance();
+		public DefaultableBoolean FormatFilteredItems { get; set; }
 
 		public ValueListItemsCollection ValueListItems
 		{

@@ -3,5 +3,8 @@ namespace Infragistics.Documents.Excel
 {
 	public class CellFillLinearGradient : CellFill
 	{
+		public double Angle { get; internal set; }
+		public WorkbookColorInfo Color1 { get; internal set; }
+		public WorkbookColorInfo Color2 { get; internal set; }
 	}
 }

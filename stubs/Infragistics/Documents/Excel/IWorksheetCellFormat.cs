@@ -3,7 +3,7 @@ namespace Infragistics.Documents.Excel
 {
 	public interface IWorksheetCellFormat
 	{
-		CellFill Fill { get; }
+		CellFill Fill { get; set; }
 
 		IWorkbookFont Font { get; }
 	}

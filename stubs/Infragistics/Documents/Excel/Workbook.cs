@@ -95,7 +95,7 @@ namespace Infragistics.Documents.Excel
 				this.Save(stream);
 		}
 
-		/// <summary>ClosedXML writes the workbook: worksheets with their values, visibility and list validations, and the named references. Both formats are written as an Office Open XML workbook (no package here writes the older binary format).</summary>
+		/// <summary>ClosedXML writes the workbook: worksheets with their values, solid cell fills (ClosedXML writes no gradient fills), visibility and list validations, and the named references. Both formats are written as an Office Open XML workbook (no package here writes the older binary format).</summary>
 		public void Save(System.IO.Stream stream)
 		{
 			using (ClosedXML.Excel.XLWorkbook xl = new ClosedXML.Excel.XLWorkbook())
@@ -106,6 +106,9 @@ namespace Infragistics.Documents.Excel
 					foreach (WorksheetRow row in worksheet.Rows)
 						foreach (System.Collections.Generic.KeyValuePair<int, WorksheetCell> cell in row.Cells.Entries)
 							sheet.Cell(row.Index + 1, cell.Key + 1).Value = ToCellValue(cell.Value.Value);
+					foreach (WorksheetRow row in worksheet.Rows)
+						foreach (System.Collections.Generic.KeyValuePair<int, WorksheetCell> cell in row.Cells.Entries)
+							SaveFill(sheet.Cell(row.Index + 1, cell.Key + 1), cell.Value.Fill);
 					foreach (WorksheetTable table in worksheet.Tables)
 						SaveTable(sheet, table);
 					foreach (System.Collections.Generic.KeyValuePair<ListDataValidationRule, WorksheetRegion> rule in worksheet.DataValidationRules)
@@ -187,6 +190,14 @@ namespace Infragistics.Documents.Excel
 			}
 			workbook.Position = 0;
 			return Load(workbook);
+		}
+
+		/// <summary>A solid fill becomes the cell's background color (its tint is not written: ClosedXML takes none for a plain color).</summary>
+		private static void SaveFill(ClosedXML.Excel.IXLCell cell, CellFill fill)
+		{
+			CellFillPattern pattern = fill as CellFillPattern;
+			if (pattern != null && pattern.PatternStyle == FillPatternStyle.Solid && pattern.BackgroundColorInfo != null)
+				cell.Style.Fill.BackgroundColor = ClosedXML.Excel.XLColor.FromColor(pattern.BackgroundColorInfo.GetResolvedColor(null));
 		}
 
 		/// <summary>A table with its style; its columns' sort conditions sort its rows and their filters become the table's filters.</summary>

@@ -18,6 +18,15 @@ namespace Infragistics.Documents.Excel
 			this.color = color;
 		}
 
+		public WorkbookColorInfo(Color color, double tint)
+		{
+			this.color = color;
+			this.Tint = tint;
+		}
+
+		/// <summary>How much lighter (above 0) or darker (below 0) the color is, -1 to 1.</summary>
+		public double? Tint { get; private set; }
+
 		public bool IsAutomatic
 		{
 			get { return this.color == null; }

@@ -18,6 +18,34 @@ namespace Infragistics.Documents.Excel
 			get { return this.rows; }
 		}
 
+		/// <summary>The cell at an A1 address such as C2.</summary>
+		public WorksheetCell GetCell(string address)
+		{
+			int row, column;
+			WorksheetRegion.ParseCellAddress(address, out row, out column);
+			return this.rows[row].Cells[column];
+		}
+
+		/// <summary>The region of an A1 address such as A2:B3 (or of one cell).</summary>
+		public WorksheetRegion GetRegion(string address)
+		{
+			string[] corners = address.Split(':');
+			int firstRow, firstColumn, lastRow, lastColumn;
+			WorksheetRegion.ParseCellAddress(corners[0], out firstRow, out firstColumn);
+			WorksheetRegion.ParseCellAddress(corners[corners.Length - 1], out lastRow, out lastColumn);
+			return new WorksheetRegion(this, firstRow, firstColumn, lastRow, lastColumn);
+		}
+
+		/// <summary>The default column width and its unit, as set.</summary>
+		public double DefaultColumnWidth { get; private set; }
+		internal WorksheetColumnWidthUnit DefaultColumnWidthUnit { get; private set; }
+
+		public void SetDefaultColumnWidth(double value, WorksheetColumnWidthUnit units)
+		{
+			this.DefaultColumnWidth = value;
+			this.DefaultColumnWidthUnit = units;
+		}
+
 		private Infragistics.Documents.Excel.Sorting.WorksheetSortSettings sortSettings;
 		private readonly Infragistics.Documents.Excel.Filtering.WorksheetFilterSettings filterSettings = new Infragistics.Documents.Excel.Filtering.WorksheetFilterSettings();
 

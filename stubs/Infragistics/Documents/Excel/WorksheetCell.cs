@@ -31,6 +31,20 @@ namespace Infragistics.Documents.Excel
 			this.Formula = Formula.Parse(value, workbook != null ? workbook.CellReferenceMode : CellReferenceMode.A1);
 		}
 
+		private WorksheetCellFormat cellFormat;
+
+		/// <summary>The cell's own format (its fill).</summary>
+		public IWorksheetCellFormat CellFormat
+		{
+			get { return this.cellFormat ?? (this.cellFormat = new WorksheetCellFormat()); }
+		}
+
+		/// <summary>The fill set on the cell's format, or null.</summary>
+		internal CellFill Fill
+		{
+			get { return this.cellFormat != null ? this.cellFormat.Fill : null; }
+		}
+
 		public string GetText()
 		{
 			return this.Value == null ? string.Empty : this.Value.ToString();

@@ -3,7 +3,7 @@ using System.Text.RegularExpressions;
 
 namespace Infragistics.Documents.Excel
 {
-	public class WorksheetRegion
+	public class WorksheetRegion : System.Collections.Generic.IEnumerable<WorksheetCell>
 	{
 		public WorksheetRegion(Worksheet worksheet, int firstRow, int firstColumn, int lastRow, int lastColumn)
 		{
@@ -42,6 +42,32 @@ namespace Infragistics.Documents.Excel
 		public override string ToString()
 		{
 			return this.ToString(CellReferenceMode.A1, true);
+		}
+
+		/// <summary>The region's cells, row by row.</summary>
+		public System.Collections.Generic.IEnumerator<WorksheetCell> GetEnumerator()
+		{
+			for (int row = this.FirstRow; row <= this.LastRow; row++)
+				for (int column = this.FirstColumn; column <= this.LastColumn; column++)
+					yield return this.Worksheet.Rows[row].Cells[column];
+		}
+
+		System.Collections.IEnumerator System.Collections.IEnumerable.GetEnumerator()
+		{
+			return this.GetEnumerator();
+		}
+
+		/// <summary>The zero-based row and column of an A1 address such as B3.</summary>
+		internal static void ParseCellAddress(string address, out int row, out int column)
+		{
+			Match match = Regex.Match(address.Replace("$", string.Empty), "^([A-Za-z]+)([0-9]+)$");
+			if (!match.Success)
+				throw new System.ArgumentException("The address is not a cell address: " + address, "address");
+			column = 0;
+			foreach (char letter in match.Groups[1].Value.ToUpperInvariant())
+				column = column * 26 + (letter - 'A' + 1);
+			column--;
+			row = int.Parse(match.Groups[2].Value) - 1;
 		}
 
 		internal static string ColumnName(int column)

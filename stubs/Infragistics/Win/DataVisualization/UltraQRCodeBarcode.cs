@@ -3,5 +3,6 @@ namespace Infragistics.Win.DataVisualization
 {
     public class UltraQRCodeBarcode : BarcodeBase
     {
+        public EncodingMode EncodingMode { get; set; }
     }
 }

@@ -34,6 +34,20 @@ namespace Infragistics.Win.DataVisualization
         public void ResetMinorTickStrokeThickness() { this.MinorTickStrokeThickness = 0; }
         public void ResetTickBrush() { this.TickBrush = null; }
         public void ResetMinorTickBrush() { this.MinorTickBrush = null; }
+        public RadialGaugeNeedleShape NeedleShape { get; set; }
+        public RadialGaugePivotShape NeedlePivotShape { get; set; }
+        public double NeedleStartExtent { get; set; }
+        public double NeedleEndExtent { get; set; }
+        public double NeedleStartWidthRatio { get; set; }
+        public double NeedleEndWidthRatio { get; set; }
+        public void ResetNeedleStartExtent() { this.NeedleStartExtent = 0; }
+        public void ResetNeedleEndExtent() { this.NeedleEndExtent = 0; }
+        public void ResetNeedleStartWidthRatio() { this.NeedleStartWidthRatio = 0; }
+        public void ResetNeedleEndWidthRatio() { this.NeedleEndWidthRatio = 0; }
+        public void ResetNeedleBrush() { this.NeedleBrush = null; }
+        public void ResetNeedleOutline() { this.NeedleOutline = null; }
+        public void ResetNeedlePivotBrush() { this.NeedlePivotBrush = null; }
+        public void ResetNeedlePivotOutline() { this.NeedlePivotOutline = null; }
         public double ScaleStartAngle { get; set; }
         public double ScaleEndAngle { get; set; }
         public double ScaleStartExtent { get; set; }

@@ -7,6 +7,9 @@ namespace Infragistics.Win.FormattedLinkLabel
 {
 	public class UltraFormattedLinkLabel : Label
 	{
+		public TreatValueAs TreatValueAs { get; set; }
+		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
+		public Infragistics.Win.DefaultableBoolean UseOsThemes { get; set; }
 		private object value;
 
 		public event LinkClickedEventHandler LinkClicked;

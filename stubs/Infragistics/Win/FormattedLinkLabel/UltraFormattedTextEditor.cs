@@ -5,6 +5,8 @@ namespace Infragistics.Win.FormattedLinkLabel
 {
 	public class UltraFormattedTextEditor : System.Windows.Forms.Label
 	{
+		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
+		public Infragistics.Win.DefaultableBoolean UseOsThemes { get; set; }
 		public new Appearance Appearance { get; set; } = new Appearance();
 		public object Value
 		{

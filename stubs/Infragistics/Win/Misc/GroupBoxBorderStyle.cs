@@ -9,5 +9,6 @@ namespace Infragistics.Win.Misc
 		RectangularSolid,
 		Alternate,
 		Rectangle,
+		Flat,
 	}
 }

@@ -9,6 +9,8 @@ namespace Infragistics.Win.Misc
 {
 	public class UltraFlowLayoutManager : Component, ISupportInitialize
 	{
+		public bool WrapItems { get; set; } = true;
+		public Orientation Orientation { get; set; }
 		private readonly Dictionary<Control, Size> preferredSizes = new Dictionary<Control, Size>();
 		private readonly Insets margins = new Insets();
 

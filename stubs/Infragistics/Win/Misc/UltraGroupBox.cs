@@ -6,8 +6,10 @@ namespace Infragistics.Win.Misc
 {
 	public class UltraGroupBox : GroupBox, ISupportInitialize
 	{
+		public GroupBoxHeaderPosition HeaderPosition { get; set; }
 		public new GroupBoxBorderStyle BorderStyle { get; set; }
 		public Appearance HeaderAppearance { get; set; }
+		public Appearance Appearance { get; set; } = new Appearance();
 		public GroupBoxViewStyle ViewStyle { get; set; }
 		public GroupBoxCaptionAlignment CaptionAlignment { get; set; }
 		public GroupBoxContentPadding ContentPadding { get; } = new GroupBoxContentPadding();

@@ -16,5 +16,18 @@ namespace Infragistics.Win.Misc
         public new UIElementBorderStyle BorderStyle { get; set; }
         public bool UseAppStyling { get; set; } = true;
         public DefaultableBoolean UseOsThemes { get; set; }
+        public Infragistics.Win.UltraWinScrollBar.ScrollBarLook ScrollBarLook { get; set; } = new Infragistics.Win.UltraWinScrollBar.ScrollBarLook();
+
+        /// <summary>The border style set (the stand-in resolves no default of its own).</summary>
+        public UIElementBorderStyle BorderStyleResolved
+        {
+            get { return this.BorderStyle; }
+        }
+
+        /// <summary>Whether OS themes are used: unless set to False.</summary>
+        public bool UseOsThemesResolved
+        {
+            get { return this.UseOsThemes != DefaultableBoolean.False; }
+        }
     }
 }

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): the control that slides out an unpinned pane.
+// Stand-in for the vendor control library (not its code): the control that slides out an unpinned pane (the dock manager places it beside the pane's tab area).
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinDock

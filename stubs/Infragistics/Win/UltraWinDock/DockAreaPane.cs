@@ -1,23 +1,25 @@
-// Stand-in for the vendor control library (not its code): a docked area holding dockable panes.
+// Stand-in for the vendor control library (not its code): a docked area of a dock manager (a group of panes along one edge of the host, or filling it).
 using System;
+using System.Drawing;
 
 namespace Infragistics.Win.UltraWinDock
 {
-	public class DockAreaPane : DockablePaneBase
+	public class DockAreaPane : DockableGroupPane
 	{
-		private readonly DockablePanesCollection panes = new DockablePanesCollection();
-
 		public DockAreaPane(DockedLocation location, Guid id) : base(id)
 		{
 			this.DockedLocation = location;
 		}
 
-		public DockedLocation DockedLocation { get; set; }
-		public ChildPaneStyle ChildPaneStyle { get; set; }
-
-		public DockablePanesCollection Panes
+		public DockAreaPane(DockedLocation location) : this(location, Guid.NewGuid())
 		{
-			get { return this.panes; }
 		}
+
+		public DockedLocation DockedLocation { get; set; }
+		public Guid DockedBefore { get; set; }
+		public Size UnfilledSize { get; set; }
+
+		/// <summary>The dock manager the area belongs to.</summary>
+		public UltraDockManager Owner { get; internal set; }
 	}
 }

@@ -7,6 +7,16 @@ namespace Infragistics.Win.UltraWinDock
 	public class DockAreasCollection : IEnumerable<DockAreaPane>
 	{
 		private readonly List<DockAreaPane> areas = new List<DockAreaPane>();
+		private readonly UltraDockManager owner;
+
+		public DockAreasCollection()
+		{
+		}
+
+		internal DockAreasCollection(UltraDockManager owner)
+		{
+			this.owner = owner;
+		}
 
 		public int Count
 		{
@@ -18,9 +28,21 @@ namespace Infragistics.Win.UltraWinDock
 			get { return this.areas[index]; }
 		}
 
+		public DockAreaPane this[string key]
+		{
+			get { return this.areas.Find(a => a.Key == key); }
+		}
+
+		public void Add(DockAreaPane area)
+		{
+			area.Owner = this.owner;
+			this.areas.Add(area);
+		}
+
 		public void AddRange(DockAreaPane[] areas)
 		{
-			this.areas.AddRange(areas);
+			foreach (DockAreaPane area in areas)
+				this.Add(area);
 		}
 
 		public IEnumerator<DockAreaPane> GetEnumerator()

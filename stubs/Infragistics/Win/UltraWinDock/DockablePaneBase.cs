@@ -1,5 +1,6 @@
-// Stand-in for the vendor control library (not its code): base of the panes of a dock manager.
+// Stand-in for the vendor control library (not its code): base of the panes of a dock manager (a control pane or a group of panes).
 using System;
+using System.Collections.Generic;
 using System.Drawing;
 
 namespace Infragistics.Win.UltraWinDock
@@ -14,12 +15,51 @@ namespace Infragistics.Win.UltraWinDock
 		}
 
 		public Guid Id { get; private set; }
+		public string Key { get; set; }
 		public string Text { get; set; }
 		public Size Size { get; set; }
 
 		public DockablePaneSettings Settings
 		{
 			get { return this.settings; }
+		}
+
+		/// <summary>The group (or dock area) holding the pane; null for a dock area.</summary>
+		public DockableGroupPane Parent { get; internal set; }
+
+		/// <summary>The dock area at the top of the pane's parents (the pane itself for a dock area).</summary>
+		public DockAreaPane DockAreaPane
+		{
+			get
+			{
+				for (DockablePaneBase pane = this; pane != null; pane = pane.Parent)
+				{
+					DockAreaPane area = pane as DockAreaPane;
+					if (area != null)
+						return area;
+				}
+				return null;
+			}
+		}
+
+		public UltraDockManager Manager
+		{
+			get
+			{
+				DockAreaPane area = this.DockAreaPane;
+				return area != null ? area.Owner : null;
+			}
+		}
+
+		/// <summary>The control panes of the pane (itself, or those below a group).</summary>
+		internal abstract IEnumerable<DockableControlPane> ControlPanes { get; }
+
+		/// <summary>Whether something of the pane shows in its dock area (a control pane that is pinned, open and docked).</summary>
+		internal abstract bool IsShownDocked { get; }
+
+		public override string ToString()
+		{
+			return this.Text ?? this.Key ?? string.Empty;
 		}
 	}
 }

@@ -6,6 +6,8 @@ namespace Infragistics.Win.UltraWinDock
 		Default,
 		Windows,
 		VisualStudio2005,
-		Office2003
+		Office2003,
+		Office2007,
+		VisualStudio2008,
 	}
 }

@@ -3,6 +3,7 @@ namespace Infragistics.Win.UltraWinEditors
 {
 	public class EditorButton : EditorButtonBase
 	{
+		public UIElementButtonStyle ButtonStyle { get; set; }
 		public Appearance Appearance { get; set; }
 		public int Width { get; set; }
 	}

@@ -6,6 +6,7 @@ namespace Infragistics.Win.UltraWinEditors
 {
     public class UltraCheckEditor : CheckBox, ISupportInitialize
     {
+        public UIElementBorderStyle BorderStyle { get; set; }
         public event CancelEventHandler BeforeCheckStateChanged;
 
         public new Infragistics.Win.Appearance Appearance { get; set; } = new Infragistics.Win.Appearance();

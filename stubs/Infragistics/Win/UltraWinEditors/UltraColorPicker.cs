@@ -15,6 +15,7 @@ namespace Infragistics.Win.UltraWinEditors
 
         /// <summary>The colour the picker offers as its default.</summary>
         public Color DefaultColor { get; set; }
+        public bool ShowOverflowIndicator { get; set; }
         public event EventHandler ValueChanged;
 
         public object Value

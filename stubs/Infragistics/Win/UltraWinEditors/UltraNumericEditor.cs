@@ -8,6 +8,7 @@ namespace Infragistics.Win.UltraWinEditors
 	/// <summary>Value, MinValue and MaxValue are the up-down's value and limits; a value change raises ValueChanged.</summary>
 	public class UltraNumericEditor : NumericUpDown, ISupportInitialize
 	{
+		public string NullText { get; set; }
 		public new object Value
 		{
 			get { return this.NumericType == NumericType.Double ? (object)decimal.ToDouble(base.Value) : this.DecimalPlaces == 0 ? (object)decimal.ToInt32(base.Value) : base.Value; }

@@ -4,6 +4,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 	public enum ItemStyle
 	{
 		Default,
-		Hyperlink
+		Hyperlink,
+		RadioButton
 	}
 }

@@ -114,6 +114,12 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			return !e.Cancel;
 		}
 
+		internal void OnItemCheckStateChanged(UltraExplorerBarItem item)
+		{
+			if (this.ItemCheckStateChanged != null)
+				this.ItemCheckStateChanged(this, new ItemEventArgs(item));
+		}
+
 		internal void OnItemRemoved(UltraExplorerBarItem item)
 		{
 			if (this.ItemRemoved != null)
@@ -143,6 +149,8 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public Appearance Appearance { get; set; }
 		public UIElementBorderStyle BorderStyle { get; set; }
 		public UltraExplorerBarGroupSettings GroupSettings { get; } = new UltraExplorerBarGroupSettings();
+		public Color ImageTransparentColor { get; set; }
+		public StateButtonCheckStyle StateButtonCheckStyle { get; set; }
 		public int GroupSpacing { get; set; }
 		public DefaultableBoolean AcceptsFocus { get; set; }
 		public IUIElementDrawFilter DrawFilter { get; set; }
@@ -274,8 +282,18 @@ namespace Infragistics.Win.UltraWinExplorerBar
 				return;
 			for (int i = 0; i < selected.Items.Count; i++)
 			{
-				if (this.GetItemBounds(i).Contains(e.Location) && this.ItemClick != null)
+				if (!this.GetItemBounds(i).Contains(e.Location))
+					continue;
+				if (this.ItemClick != null)
 					this.ItemClick(this, new ItemEventArgs(selected.Items[i]));
+				// A radio-button item is checked by the click (its group's other items unchecked).
+				if (this.ItemSettings.Style == ItemStyle.RadioButton || selected.Items[i].Settings.Style == ItemStyle.RadioButton)
+				{
+					foreach (UltraExplorerBarItem other in selected.Items)
+						if (other != selected.Items[i])
+							other.Checked = false;
+					selected.Items[i].Checked = true;
+				}
 			}
 		}
 	}

@@ -10,6 +10,8 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			get { return this.appearancesLarge; }
 		}
 
+		public GroupAppearances AppearancesSmall { get; } = new GroupAppearances();
+
 		public GroupStyle Style { get; set; }
 		public int ContainerHeight { get; set; }
 		public DefaultableBoolean AllowDrag { get; set; }

@@ -14,7 +14,21 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		{
 			get { return this.Group == null ? -1 : this.Group.Items.IndexOf(this); }
 		}
-		public bool Checked { get; set; }
+		private bool isChecked;
+
+		/// <summary>Whether the item is checked; a change raises the bar's ItemCheckStateChanged.</summary>
+		public bool Checked
+		{
+			get { return this.isChecked; }
+			set
+			{
+				if (this.isChecked == value)
+					return;
+				this.isChecked = value;
+				if (this.Group != null && this.Group.Bar != null)
+					this.Group.Bar.OnItemCheckStateChanged(this);
+			}
+		}
 		public string ForceApplyResources { get; set; }
 		public UltraExplorerBarItemSettings Settings { get; } = new UltraExplorerBarItemSettings();
 	}

@@ -21,6 +21,7 @@ namespace Infragistics.Win.UltraWinForm
         Flat,
         SystemNormal,
         OpenOffice,
+        OfficeAppStyle,
         Glossy,
     }
 }

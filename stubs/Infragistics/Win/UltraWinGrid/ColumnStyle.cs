@@ -7,6 +7,8 @@ namespace Infragistics.Win.UltraWinGrid
 		DropDown,
 		DropDownList,
 		Button,
-		DropDownValidate
+		DropDownValidate,
+		RadioButton,
+		RadioButtonGroup
 	}
 }

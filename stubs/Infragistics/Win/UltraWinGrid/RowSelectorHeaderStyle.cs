@@ -4,6 +4,7 @@ namespace Infragistics.Win.UltraWinGrid
 	public enum RowSelectorHeaderStyle
 	{
 		Default,
-		ColumnChooserButtonWithSeparator
+		ColumnChooserButtonWithSeparator,
+		ExtendFirstColumn
 	}
 }

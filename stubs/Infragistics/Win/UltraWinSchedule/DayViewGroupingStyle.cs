@@ -8,5 +8,6 @@ namespace Infragistics.Win.UltraWinSchedule
 		OwnerWithinDate,
 		Grouped,
 		Overlapped,
+		ByOwner,
 	}
 }

@@ -6,6 +6,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		NoLimit,
 		LimitByNumberOfOccurrences,
 		LimitByDate,
-		SpecifiedNumberOfOccurrences
+		SpecifiedNumberOfOccurrences,
+		Count
 	}
 }

@@ -12,6 +12,10 @@ namespace Infragistics.Win.UltraWinScrollBar
 		private Appearance thumbAppearance;
 
 		public ScrollBarViewStyle ViewStyle { get; set; }
+		public ScrollBarArrowStyle ScrollBarArrowStyle { get; set; }
+		public DefaultableBoolean ShowMinMaxButtons { get; set; }
+		public Appearance ButtonAppearanceHorizontal { get; set; } = new Appearance();
+		public Appearance ButtonAppearanceVertical { get; set; } = new Appearance();
 
 		public Appearance Appearance
 		{

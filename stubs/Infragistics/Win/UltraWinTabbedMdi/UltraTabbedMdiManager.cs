@@ -6,6 +6,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 {
 	public class UltraTabbedMdiManager : Component, ISupportInitialize
 	{
+		public MdiTabGroupSettings TabGroupSettings { get; } = new MdiTabGroupSettings();
 		public UltraTabbedMdiManager()
 		{
 		}

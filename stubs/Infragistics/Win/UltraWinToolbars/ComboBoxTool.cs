@@ -25,6 +25,28 @@ namespace Infragistics.Win.UltraWinToolbars
 			}
 		}
 
+		private string text;
+
+		/// <summary>The text in the tool's edit portion (the chosen item's text until other text is set); a change raises the manager's ToolValueChanged.</summary>
+		public string Text
+		{
+			get
+			{
+				if (this.text != null)
+					return this.text;
+				return this.ValueList != null && this.selectedIndex >= 0 && this.selectedIndex < this.ValueList.ValueListItems.Count
+					? this.ValueList.ValueListItems[this.selectedIndex].DisplayText : string.Empty;
+			}
+			set
+			{
+				if (value == this.text)
+					return;
+				this.text = value;
+				if (this.ToolbarsManager != null)
+					this.ToolbarsManager.RaiseToolValueChanged(this);
+			}
+		}
+
 		/// <summary>The data value of the chosen item, null for none.</summary>
 		public object Value
 		{

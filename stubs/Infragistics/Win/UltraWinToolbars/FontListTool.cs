@@ -6,5 +6,28 @@ namespace Infragistics.Win.UltraWinToolbars
 		public FontListTool(string key) : base(key)
 		{
 		}
+
+		private object value;
+
+		/// <summary>The chosen font name; a change raises the manager's ToolValueChanged.</summary>
+		public object Value
+		{
+			get { return this.value; }
+			set
+			{
+				if (Equals(value, this.value))
+					return;
+				this.value = value;
+				if (this.ToolbarsManager != null)
+					this.ToolbarsManager.RaiseToolValueChanged(this);
+			}
+		}
+
+		/// <summary>The chosen font name as text.</summary>
+		public string Text
+		{
+			get { return this.value == null ? string.Empty : this.value.ToString(); }
+			set { this.Value = value; }
+		}
 	}
 }

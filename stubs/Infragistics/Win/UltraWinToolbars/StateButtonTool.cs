@@ -3,6 +3,7 @@ namespace Infragistics.Win.UltraWinToolbars
 {
 	public class StateButtonTool : ToolBase
 	{
+		public StateButtonMenuDisplayStyle MenuDisplayStyle { get; set; }
 		public StateButtonTool(string key) : base(key)
 		{
 		}

@@ -34,6 +34,14 @@ namespace Infragistics.Win.UltraWinTree
 		public ShowEditorButtons ShowEditorButtons { get; set; }
 		/// <summary>The editor of the nodes (null: plain text).</summary>
 		public EmbeddableEditorBase Editor { get; set; }
+		/// <summary>The control whose editor the nodes use (null: none).</summary>
+		public System.Windows.Forms.Control EditorControl { get; set; }
+
+		public void ResetEditorControl() { this.EditorControl = null; }
+		public void ResetMaxLabelWidth() { this.MaxLabelWidth = 0; }
+		public void ResetMaxLabelHeight() { this.MaxLabelHeight = 0; }
+		public void ResetNodeSpacingBefore() { this.NodeSpacingBefore = 0; }
+		public void ResetNodeSpacingAfter() { this.NodeSpacingAfter = 0; }
 
 		private Appearance activeNodeAppearance;
 

@@ -208,10 +208,15 @@ namespace Infragistics.Win.UltraWinTree
 		/// <summary>Pastes into the selected node, or at the root when none is selected.</summary>
 		public void PasteNodes()
 		{
+			this.PasteNodes(this.selectedNodes.Count > 0 ? this.selectedNodes[0] : null);
+		}
+
+		/// <summary>Pastes into the node, or at the root for null.</summary>
+		public void PasteNodes(UltraTreeNode targetNode)
+		{
 			if (this.clipboardNodes == null)
 				return;
 
-			UltraTreeNode targetNode = this.selectedNodes.Count > 0 ? this.selectedNodes[0] : null;
 			TreeNodesCollection target = targetNode != null ? targetNode.Nodes : this.nodes;
 			foreach (UltraTreeNode node in this.clipboardNodes)
 			{
@@ -232,12 +237,24 @@ namespace Infragistics.Win.UltraWinTree
 
 		public void SaveAsXml(string fileName)
 		{
+			this.SaveDocument().Save(fileName);
+		}
+
+		/// <summary>Writes the same layout as SaveAsXml, as one binary string.</summary>
+		public void SaveAsBinary(string fileName)
+		{
+			using (System.IO.BinaryWriter writer = new System.IO.BinaryWriter(System.IO.File.Create(fileName)))
+				writer.Write(this.SaveDocument().OuterXml);
+		}
+
+		private XmlDocument SaveDocument()
+		{
 			XmlDocument document = new XmlDocument();
 			XmlElement root = document.CreateElement("UltraTree");
 			document.AppendChild(root);
 			foreach (UltraTreeNode node in this.nodes)
 				SaveNode(document, root, node);
-			document.Save(fileName);
+			return document;
 		}
 
 		private static void SaveNode(XmlDocument document, XmlElement parent, UltraTreeNode node)
@@ -275,6 +292,20 @@ namespace Infragistics.Win.UltraWinTree
 		{
 			XmlDocument document = new XmlDocument();
 			document.Load(fileName);
+			this.LoadDocument(document);
+		}
+
+		/// <summary>Reads a layout written by SaveAsBinary.</summary>
+		public void LoadFromBinary(string fileName)
+		{
+			XmlDocument document = new XmlDocument();
+			using (System.IO.BinaryReader reader = new System.IO.BinaryReader(System.IO.File.OpenRead(fileName)))
+				document.LoadXml(reader.ReadString());
+			this.LoadDocument(document);
+		}
+
+		private void LoadDocument(XmlDocument document)
+		{
 			this.selectedNodes.Clear();
 			this.activeNode = null;
 			this.nodes.Clear();
@@ -487,6 +518,19 @@ namespace Infragistics.Win.UltraWinTree
 
 		private UIElement rootElement;
 		private readonly Dictionary<UltraTreeNode, EmbeddableUIElementBase> editorElements = new Dictionary<UltraTreeNode, EmbeddableUIElementBase>();
+
+		/// <summary>The element covering the tree.</summary>
+		public UIElement UIElement
+		{
+			get { return this.RootElement; }
+		}
+
+		/// <summary>Measures and draws the nodes again.</summary>
+		public void RefreshMetrics()
+		{
+			this.PerformLayout();
+			this.Invalidate();
+		}
 
 		/// <summary>The element covering the tree, the parent of the editors' elements.</summary>
 		private UIElement RootElement

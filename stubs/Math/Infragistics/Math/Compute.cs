@@ -1,11 +1,35 @@
-// Stand-in for the vendor control library (not its code): statistics of a vector; minimum, maximum and median computed by MathNet.Numerics.
+// Stand-in for the vendor control library (not its code): statistics of a vector and matrix algebra, computed by MathNet.Numerics.
 using System.Linq;
+using MathNet.Numerics.LinearAlgebra;
 using MathNet.Numerics.Statistics;
 
 namespace Infragistics.Math
 {
     public static class Compute
     {
+        public static double Determinant(Matrix x)
+        {
+            return x.Inner.Determinant();
+        }
+
+        /// <summary>The cofactor of the element at (row, column): the signed determinant of the matrix without that row and column.</summary>
+        public static double CofactorMatrix(Matrix x, int row, int column)
+        {
+            double minor = x.Inner.RemoveRow(row).RemoveColumn(column).Determinant();
+            return (row + column) % 2 == 0 ? minor : -minor;
+        }
+
+        public static Matrix Transpose(Matrix x)
+        {
+            return new Matrix(x.Inner.Transpose());
+        }
+
+        /// <summary>The matrix product of x and the vector taken as a column.</summary>
+        public static Matrix MatrixProduct(Matrix x, Vector y)
+        {
+            return new Matrix(x.Inner.Multiply(Matrix<double>.Build.DenseOfColumnArrays(y.ToArray())));
+        }
+
         public static double Min(Vector x)
         {
             return Statistics.Minimum(x.ToArray());

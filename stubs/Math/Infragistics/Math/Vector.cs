@@ -10,6 +10,12 @@ namespace Infragistics.Math
             this.elements = new double[length];
         }
 
+        /// <summary>The elements laid out in the dimensions given, e.g. {2, 1} for a column of two.</summary>
+        public Vector(double[] elements, int[] dimensions)
+        {
+            this.elements = (double[])elements.Clone();
+        }
+
         public double this[int index]
         {
             get { return this.elements[index]; }

@@ -1,0 +1,90 @@
+Imports System.Reflection
+Imports Infragistics.Win
+Imports Infragistics.Win.UltraWinTree
+Imports UltraTree_MiscFeatures_VB
+Imports Xunit
+
+Public Class FeatureControlPanelTests
+    Implements IDisposable
+
+    Private ReadOnly main As New frmMain()
+
+    Public Sub New()
+        main.Show()
+        Application.DoEvents()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        main.Close()
+    End Sub
+
+    Private Shared Function Find(Of T As Control)(form As Form, name As String) As T
+        Return DirectCast(form.Controls.Find(name, True).Single(), T)
+    End Function
+
+    ''' <summary>
+    ''' Picks the feature, presses Control Panel and, once the modal panel shows, runs the action on
+    ''' it and closes it with its Close button.
+    ''' </summary>
+    Private Sub UsePanel(feature As NewFeatureType, action As Action(Of frmControlPanel))
+        Find(Of ListBox)(main, "listBox1").SelectedIndex = CInt(feature)
+        Dim onIdle As EventHandler = Nothing
+        onIdle = Sub(sender, e)
+                     Dim panel = Application.OpenForms.OfType(Of frmControlPanel)().FirstOrDefault()
+                     If panel Is Nothing Then Return
+                     RemoveHandler Application.Idle, onIdle
+                     Try
+                         action(panel)
+                     Finally
+                         Find(Of Button)(panel, "cmdClose").PerformClick()
+                     End Try
+                 End Sub
+        AddHandler Application.Idle, onIdle
+        Find(Of Button)(main, "button1").PerformClick()
+    End Sub
+
+    Private ReadOnly Property Tree As UltraTree
+        Get
+            Return Find(Of UltraTree)(main, "ultraTree1")
+        End Get
+    End Property
+
+    <Fact>
+    Public Sub Load_ListsSixFeatures_AndDescribesTheFirst()
+        Assert.Equal(6, Find(Of ListBox)(main, "listBox1").Items.Count)
+        Assert.StartsWith("Nodes can be cut, copied and pasted", Find(Of TextBox)(main, "textBox1").Text)
+        Assert.Equal(10, Tree.Nodes.Count)
+        Assert.Equal(10, Tree.Nodes(0).Nodes.Count)
+    End Sub
+
+    <Fact>
+    Public Sub CutCopyPastePanel_CopiesFirstRootIntoActiveNode()
+        Tree.ActiveNode = Tree.Nodes(1)
+        UsePanel(NewFeatureType.CutCopyPaste,
+                 Sub(panel)
+                     Find(Of Button)(panel, "cmdCopySelectedNodes").PerformClick()
+                     Find(Of Button)(panel, "cmdPasteNodes").PerformClick()
+                 End Sub)
+        Assert.Equal(11, Tree.Nodes(1).Nodes.Count)
+        Assert.Equal(Tree.Nodes(0).Text, Tree.Nodes(1).Nodes(10).Text)
+    End Sub
+
+    <Fact>
+    Public Sub SpacingAndMultilinePanels_SetControlLevelOverride_AndResetRestoresDefault()
+        UsePanel(NewFeatureType.InterNodeSpacing,
+                 Sub(panel)
+                     Dim slider = Find(Of TrackBar)(panel, "tbNodeSpacingBefore")
+                     slider.Value = 6
+                     GetType(TrackBar).GetMethod("OnScroll", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(slider, New Object() {EventArgs.Empty})
+                     Assert.Equal(6, Tree.Override.NodeSpacingBefore)
+                     Assert.Equal("NodeSpacingBefore (6)", Find(Of Label)(panel, "lblNodeSpacingBefore").Text)
+                     Find(Of Button)(panel, "cmdResetNodeSpacingBefore").PerformClick()
+                 End Sub)
+        Assert.Equal(0, Tree.Override.NodeSpacingBefore)
+
+        UsePanel(NewFeatureType.MultilineNodes,
+                 Sub(panel) Find(Of CheckBox)(panel, "chkMultiline").CheckState = CheckState.Checked)
+        Assert.Equal(DefaultableBoolean.True, Tree.Override.Multiline)
+    End Sub
+
+End Class

@@ -1,0 +1,50 @@
+using System.Linq;
+using System.Windows.Forms;
+using Infragistics.Samples;
+using Infragistics.Win.UltraWinEditors;
+using Infragistics.Win.UltraWinGrid;
+using Xunit;
+using ColumnStyle = Infragistics.Win.UltraWinGrid.ColumnStyle;
+
+public class SamplesFormTests
+{
+    private static T Find<T>(Form form, string name) where T : Control
+    {
+        return (T)form.Controls.Find(name, true).Single();
+    }
+
+    [Fact]
+    public void Load_BindsCategoriesWithProducts_AndOptionColumnsPickOnePerBand()
+    {
+        using (SamplesForm form = new SamplesForm())
+        {
+            form.Show();
+            Application.DoEvents();
+            UltraGrid grid = Find<UltraGrid>(form, "ultraGrid1");
+            Assert.Equal(5, grid.Rows.Count);
+            Assert.Equal(typeof(bool), grid.DisplayLayout.Bands[0].Columns["Option"].DataType);
+            Assert.Equal(ColumnStyle.RadioButton, grid.DisplayLayout.Bands[0].Columns["Option"].Style);
+            Assert.Equal(ColumnStyle.RadioButton, grid.DisplayLayout.Bands[1].Columns["Option"].Style);
+            form.Close();
+        }
+    }
+
+    [Fact]
+    public void RowsCollectionChoice_GroupsOptionsPerRowsCollection_AndBandChoiceRestores()
+    {
+        using (SamplesForm form = new SamplesForm())
+        {
+            form.Show();
+            Application.DoEvents();
+            UltraGrid grid = Find<UltraGrid>(form, "ultraGrid1");
+
+            Find<UltraRadioButton>(form, "ultraRadioButtonByRowsCollection").Checked = true;
+            Assert.Equal(ColumnStyle.RadioButtonGroup, grid.DisplayLayout.Bands[0].Columns["Option"].Style);
+            Assert.Equal(ColumnStyle.RadioButtonGroup, grid.DisplayLayout.Bands[1].Columns["Option"].Style);
+
+            Find<UltraRadioButton>(form, "ultraRadioButtonByBand").Checked = true;
+            Assert.Equal(ColumnStyle.RadioButton, grid.DisplayLayout.Bands[1].Columns["Option"].Style);
+            form.Close();
+        }
+    }
+}

@@ -1,0 +1,75 @@
+Imports System.Reflection
+Imports Excel_ColorModel
+Imports Infragistics.Documents.Excel
+Imports Infragistics.Win.Misc
+Imports Infragistics.Win.UltraWinEditors
+Imports Xunit
+
+Public Class FrmMainTests
+
+    Private Shared Function Find(Of T As Control)(form As Form, name As String) As T
+        Return DirectCast(form.Controls.Find(name, True).Single(), T)
+    End Function
+
+    ' Clicks Generate and cancels the save dialog it opens; returns the worksheet written.
+    Private Shared Function Generate(form As frmMain) As Worksheet
+        Dim closer As New Timer() With {.Interval = 100}
+        AddHandler closer.Tick, Sub(s, e)
+                                    For Each open As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form).ToList()
+                                        open.DialogResult = DialogResult.Cancel
+                                        open.Close()
+                                    Next
+                                End Sub
+        closer.Start()
+        Try
+            Find(Of UltraButton)(form, "btnGenerate").PerformClick()
+        Finally
+            closer.Dispose()
+        End Try
+        Return DirectCast(GetType(frmMain).GetField("worksheet", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form), Worksheet)
+    End Function
+
+    <Fact>
+    Public Sub Generate_FillsTheThreeBlocksWithThePickedColorsAndDescribesThem()
+        Dim form As New frmMain()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Find(Of UltraColorPicker)(form, "colorSolidColor").Color = Color.Red
+            Find(Of UltraComboEditor)(form, "cboTint").SelectedIndex = 4
+            Find(Of UltraComboEditor)(form, "cboGradientType").SelectedIndex = 0
+
+            Dim sheet = Generate(form)
+
+            Dim solid = DirectCast(sheet.GetCell("B3").CellFormat.Fill, CellFillPattern)
+            Assert.Equal(Color.Red, solid.BackgroundColorInfo.GetResolvedColor(Nothing))
+            Assert.Equal(-0.5, solid.BackgroundColorInfo.Tint.Value, 6)
+            Assert.Equal(String.Format("Solid fill of the color {0} with the tint {1}", Color.Red, -0.5), sheet.GetCell("C2").Value)
+            Assert.IsType(Of CellFillPattern)(sheet.GetCell("A5").CellFormat.Fill)
+            Dim gradient = DirectCast(sheet.GetCell("A9").CellFormat.Fill, CellFillLinearGradient)
+            Assert.Equal(45.0, gradient.Angle)
+            Assert.StartsWith("Linear gradient fill", CStr(sheet.GetCell("C8").Value))
+            Assert.Null(sheet.GetCell("C3").CellFormat.Fill)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Generate_ByDefault_WritesARectangularGradientFromTheCentre()
+        Dim form As New frmMain()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim sheet = Generate(form)
+            Dim gradient = DirectCast(sheet.GetCell("B8").CellFormat.Fill, CellFillRectangularGradient)
+            Assert.Equal(0.5, gradient.Left)
+            Assert.Equal(0.5, gradient.Bottom)
+            Assert.Equal(0.3, DirectCast(sheet.GetCell("A2").CellFormat.Fill, CellFillPattern).BackgroundColorInfo.Tint.Value, 6)
+            Assert.Equal(FillPatternStyle.Solid, DirectCast(sheet.GetCell("B6").CellFormat.Fill, CellFillPattern).PatternStyle)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,60 @@
+Imports DataBinding_VB
+Imports Infragistics.Win.UltraWinSchedule
+Imports Xunit
+
+Public Class Form1Tests
+
+    <Fact>
+    Public Sub Load_BindsTheAppointmentsAndOwners_TheFirstTenRecurringInGreen()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim info = form.ultraCalendarInfo1
+            Assert.Equal(200, form.AppointmentGrid.Rows.Count)
+            Assert.Equal(26, form.OwnersGrid.Rows.Count)
+            Dim first = info.Appointments(0)
+            Assert.NotNull(first.Recurrence)
+            Assert.Equal(RecurrencePatternFrequency.Daily, first.Recurrence.PatternFrequency)
+            Assert.Equal(10, first.Recurrence.RangeMaxOccurrences)
+            Assert.Equal(Color.Green, first.BarColor)
+            Assert.Equal(Color.Yellow, info.Appointments(10).BarColor)
+            Assert.Equal(DayViewGroupingStyle.ByOwner, form.ultraDayView1.GroupingStyle)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ActivatingAnAppointmentRow_SelectsItsAppointment_WithoutMovingTheGridBack()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim row = form.AppointmentGrid.Rows(25)
+            form.AppointmentGrid.ActiveRow = row
+
+            Dim selected = form.ultraCalendarInfo1.SelectedAppointments
+            Assert.Equal(1, selected.Count)
+            Assert.Equal(25, selected(0).BindingListIndex)
+            Assert.Equal(row.Cells("Subject").Value, selected(0).Subject)
+            Assert.Same(row, form.AppointmentGrid.ActiveRow)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SelectingAnAppointment_MovesTheGridToItsRow()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            form.ultraCalendarInfo1.SelectedAppointments.Add(form.ultraCalendarInfo1.Appointments(40))
+            Assert.Equal(form.ultraCalendarInfo1.Appointments(40).BindingListIndex, form.AppointmentGrid.ActiveRow.ListIndex)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+End Class
