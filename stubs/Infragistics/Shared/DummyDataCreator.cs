@@ -37,6 +37,40 @@ namespace Infragistics.Shared
 			return "Item " + random.Next(100);
 		}
 
+		public static bool RandomBool()
+		{
+			return random.Next(2) == 1;
+		}
+
+		/// <summary>A whole number from min to max, both included.</summary>
+		public static int RandomInt(int min, int max)
+		{
+			return random.Next(min, max + 1);
+		}
+
+		public static decimal RandomDecimal()
+		{
+			return (decimal)Math.Round(random.NextDouble() * 100, 2);
+		}
+
+		/// <summary>A day within a year of today.</summary>
+		public static DateTime RandomDate()
+		{
+			return DateTime.Today.AddDays(random.Next(-365, 366));
+		}
+
+		/// <summary>A small bitmap with the text drawn on it.</summary>
+		public static Bitmap GetTextBitmap(string text)
+		{
+			Bitmap bitmap = new Bitmap(24, 16);
+			using (Graphics graphics = Graphics.FromImage(bitmap))
+			{
+				graphics.Clear(Color.White);
+				graphics.DrawString(text, SystemFonts.DefaultFont, Brushes.Black, 2, 1);
+			}
+			return bitmap;
+		}
+
 		public static Color RandomColor()
 		{
 			return Color.FromArgb(random.Next(256), random.Next(256), random.Next(256));

@@ -55,5 +55,11 @@ Namespace My.Resources
             End Get
         End Property
 
+        Friend ReadOnly Property PopulationFormat() As String
+            Get
+                Return ResourceManager.GetString("PopulationFormat", resourceCulture)
+            End Get
+        End Property
+
     End Module
 End Namespace

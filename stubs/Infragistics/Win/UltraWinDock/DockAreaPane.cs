@@ -6,6 +6,7 @@ namespace Infragistics.Win.UltraWinDock
 {
 	public class DockAreaPane : DockableGroupPane
 	{
+		public System.Drawing.Point FloatingLocation { get; set; }
 		public DockAreaPane(DockedLocation location, Guid id) : base(id)
 		{
 			this.DockedLocation = location;

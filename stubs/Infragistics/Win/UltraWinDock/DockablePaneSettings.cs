@@ -11,6 +11,7 @@ namespace Infragistics.Win.UltraWinDock
 		public DefaultableBoolean AllowFloating { get; set; }
 		public PaneDoubleClickAction DoubleClickAction { get; set; }
 		public Appearance CaptionAppearance { get; set; }
+		public Appearance Appearance { get; set; }
 
 		public Appearance TabAppearance
 		{

@@ -174,9 +174,9 @@ namespace Infragistics.Win.UltraWinDock
 		}
 
 		/// <summary>The control panes of every dock area, area by area.</summary>
-		public IEnumerable<DockableControlPane> ControlPanes
+		public DockableControlPanesCollection ControlPanes
 		{
-			get { return this.dockAreas.SelectMany(a => a.ControlPanes).ToList(); }
+			get { return new DockableControlPanesCollection(this.dockAreas.SelectMany(a => a.ControlPanes).ToList()); }
 		}
 
 		private IEnumerable<DockablePaneBase> AllPanes

@@ -14,6 +14,21 @@ namespace Infragistics.Win.UltraWinToolbars
 		public Infragistics.Win.Notifications.NotificationBadgeSettings NotificationBadgeSettings { get; } = new Infragistics.Win.Notifications.NotificationBadgeSettings();
 		public ApplicationMenu2010DisplayStyle DisplayStyle { get; set; }
 
+		/// <summary>The manager whose ribbon holds the menu.</summary>
+		internal UltraToolbarsManager Manager { get; set; }
+
+		/// <summary>The tool whose content the menu showed last (set by the BeforeApplicationMenu2010Displayed handler).</summary>
+		public PopupToolBase ActiveContentTool { get; private set; }
+
+		/// <summary>Shows the menu: raises the manager's BeforeApplicationMenu2010Displayed and keeps the content tool it picks (the stand-in draws no menu).</summary>
+		public void DropDown()
+		{
+			BeforeApplicationMenu2010DisplayedEventArgs e = new BeforeApplicationMenu2010DisplayedEventArgs();
+			if (this.Manager != null)
+				this.Manager.OnBeforeApplicationMenu2010Displayed(e);
+			this.ActiveContentTool = e.ActiveContentTool;
+		}
+
 		internal ApplicationMenu2010DisplayStyle DisplayStyleResolved
 		{
 			get { return this.DisplayStyle; }

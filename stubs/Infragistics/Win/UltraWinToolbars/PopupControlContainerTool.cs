@@ -4,7 +4,7 @@ using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinToolbars
 {
-	public class PopupControlContainerTool : ToolBase
+	public class PopupControlContainerTool : PopupToolBase
 	{
 		private ToolStripDropDown dropDown;
 

@@ -1,7 +1,7 @@
 // Stand-in for the vendor control library (not its code): a tool that drops down a menu of tools.
 namespace Infragistics.Win.UltraWinToolbars
 {
-	public class PopupMenuTool : ToolBase
+	public class PopupMenuTool : PopupToolBase
 	{
 		private readonly ToolsCollection tools = new ToolsCollection();
 		private readonly PopupMenuSettings settings = new PopupMenuSettings();

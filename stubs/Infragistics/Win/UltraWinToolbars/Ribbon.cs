@@ -11,6 +11,7 @@ namespace Infragistics.Win.UltraWinToolbars
 			this.ApplicationMenu = new ApplicationMenu(manager);
 			this.QuickAccessToolbar = new QuickAccessToolbar(manager);
 			this.ApplicationMenu2010.NavigationMenu.NonInheritedTools.LookupManager = manager;
+			this.ApplicationMenu2010.Manager = manager;
 		}
 
 		public string Caption { get; set; }

@@ -14,6 +14,15 @@ namespace Infragistics.Win.UltraWinToolbars
 
 		public event BeforeToolDropdownEventHandler BeforeToolDropdown;
 		public event ToolClickEventHandler ToolClick;
+
+		/// <summary>Raised before the ribbon's application menu shows (its DropDown()).</summary>
+		public event System.EventHandler<BeforeApplicationMenu2010DisplayedEventArgs> BeforeApplicationMenu2010Displayed;
+
+		internal void OnBeforeApplicationMenu2010Displayed(BeforeApplicationMenu2010DisplayedEventArgs e)
+		{
+			if (this.BeforeApplicationMenu2010Displayed != null)
+				this.BeforeApplicationMenu2010Displayed(this, e);
+		}
 		public event ToolEventHandler ToolValueChanged;
 
 		/// <summary>Raised when a tool's value changes (a combo box tool's chosen item).</summary>

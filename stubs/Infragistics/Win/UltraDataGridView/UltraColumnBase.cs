@@ -1,0 +1,33 @@
+// Stand-in for the vendor control library (not its code): the base of the data grid view columns that show an editor of the library; keeps its look settings.
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraDataGridView
+{
+	public abstract class UltraColumnBase : DataGridViewColumn
+	{
+		private Appearance cellAppearance;
+
+		/// <summary>The stand-in's cells show their value as text.</summary>
+		protected UltraColumnBase()
+			: this(new DataGridViewTextBoxCell())
+		{
+		}
+
+		/// <summary>The column does not size itself to its cells: Mono's grid sizes a column added to a bound grid before its rows have cells for it, which fails.</summary>
+		protected UltraColumnBase(DataGridViewCell cellTemplate)
+			: base(cellTemplate)
+		{
+			this.AutoSizeMode = DataGridViewAutoSizeColumnMode.None;
+		}
+
+		public UIElementButtonStyle ButtonStyle { get; set; }
+		public bool FlatMode { get; set; }
+		public bool SupportsThemes { get; set; }
+
+		public Appearance CellAppearance
+		{
+			get { return this.cellAppearance ?? (this.cellAppearance = new Appearance()); }
+			set { this.cellAppearance = value; }
+		}
+	}
+}

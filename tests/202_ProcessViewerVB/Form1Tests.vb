@@ -1,0 +1,69 @@
+Imports System.Reflection
+Imports Infragistics.Win.UltraWinToolbars
+Imports ProcessViewer_VB
+Imports Xunit
+
+Public Class Form1Tests
+    Implements IDisposable
+
+    Private ReadOnly form As New Form1()
+
+    Public Sub New()
+        form.Show()
+        Application.DoEvents()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        form.Close()
+    End Sub
+
+    Private Function Find(Of T As Control)(name As String) As T
+        Return DirectCast(form.Controls.Find(name, True).Single(), T)
+    End Function
+
+    ''' <summary>Runs the load timer's handler the way its Elapsed event does.</summary>
+    Private Sub LoadProcesses()
+        GetType(Form1).GetMethod("timer1_Elapsed", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, New Object() {Nothing, Nothing})
+    End Sub
+
+    ''' <summary>Clicks the tool the way a click on the toolbar does.</summary>
+    Private Sub Click(toolKey As String)
+        GetType(UltraToolbarsManager).GetMethod("ClickTool", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form.ultraToolbarsManager1, New Object() {form.ultraToolbarsManager1.Tools(toolKey)})
+    End Sub
+
+    <Fact>
+    Public Sub Timer_ListsProcesses_AndSelectingOneShowsItInPropertyPane()
+        LoadProcesses()
+        Dim processes = Find(Of ListView)("lvProcesses")
+        Assert.True(processes.Items.Count > 0)
+        Assert.Equal("Ready", form.ultraStatusBar1.Panels(0).Text)
+
+        Dim own = processes.Items.Cast(Of ListViewItem)().First(Function(i) CInt(i.Tag) = Process.GetCurrentProcess().Id)
+        own.Selected = True
+        Application.DoEvents()
+        ' The pane names the process; its modules are listed (a detail this runtime cannot read
+        ' shows the process as unavailable instead of its properties).
+        Assert.StartsWith("Process: " & own.Text, form.ultraDockManager1.ControlPanes("property_grid").Text)
+        Assert.True(Find(Of ListView)("lvModules").Items.Count > 0)
+    End Sub
+
+    <Fact>
+    Public Sub FormatToolbar_SetsFontStyleAndSize()
+        Dim manager = form.ultraToolbarsManager1
+        Click("Bold")
+        Assert.True(form.Font.Bold)
+        DirectCast(manager.Tools("FontSize"), ComboBoxTool).Text = "12"
+        Assert.Equal(12.0F, form.Font.Size)
+    End Sub
+
+    <Fact>
+    Public Sub ViewMenu_ClosesAndReopensPanes()
+        Dim tool = DirectCast(form.ultraToolbarsManager1.Tools("Loaded Modules"), StateButtonTool)
+        Click("Loaded Modules")
+        Assert.False(tool.Checked)
+        Assert.True(form.ultraDockManager1.ControlPanes("loaded_modules").Closed)
+        Click("Loaded Modules")
+        Assert.False(form.ultraDockManager1.ControlPanes("loaded_modules").Closed)
+    End Sub
+
+End Class

@@ -1,0 +1,79 @@
+Imports DataGridView_Editor_Columns_VB
+Imports Infragistics.Win
+Imports Infragistics.Win.UltraDataGridView
+Imports Infragistics.Win.UltraWinEditors
+Imports Xunit
+
+Public Class Form1Tests
+
+    Private Shared Function Find(Of T As Control)(form As Form, name As String) As T
+        Return DirectCast(form.Controls.Find(name, True).Single(), T)
+    End Function
+
+    Private Shared Function Columns(form As Form) As List(Of UltraColumnBase)
+        Return Find(Of DataGridView)(form, "dataGridView1").Columns.Cast(Of UltraColumnBase)().ToList()
+    End Function
+
+    <Fact>
+    Public Sub Load_BindsTenRowsToAnEditorColumnPerField()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = Find(Of DataGridView)(form, "dataGridView1")
+            Assert.Equal(14, grid.Columns.Count)
+            Assert.Equal(10, DirectCast(grid.DataSource, DataTable).Rows.Count)
+            Assert.Equal("Row 3", grid.Rows(3).Cells("UltraTextEditorColumn").Value)
+            Assert.Equal(6, DirectCast(grid.Columns("UltraComboEditorColumn"), UltraComboEditorColumn).ValueList.ValueListItems.Count)
+            Assert.Equal("nnn.nn", DirectCast(grid.Columns("UltraMaskEditorColumn"), UltraMaskEditorColumn).MaskInput)
+            Dim progress = CInt(grid.Rows(0).Cells("UltraProgressBarEditorColumn").Value)
+            Assert.InRange(progress, 0, 100)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Themes_TurnedOff_EnableTheButtonSettings_WhichEveryColumnTakes()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Find(Of UltraCheckEditor)(form, "chkThemes").Checked = False
+            Assert.True(Columns(form).All(Function(c) Not c.SupportsThemes))
+            Assert.True(Find(Of UltraComboEditor)(form, "cboButtonStyle").Enabled)
+
+            Find(Of UltraComboEditor)(form, "cboButtonStyle").Value = UIElementButtonStyle.Flat
+            Assert.True(Columns(form).All(Function(c) c.ButtonStyle = UIElementButtonStyle.Flat))
+            Find(Of UltraCheckEditor)(form, "chkFlatMode").Checked = True
+            Assert.True(Columns(form).All(Function(c) c.FlatMode))
+
+            Find(Of UltraCheckEditor)(form, "chkThemes").Checked = True
+            Assert.False(Find(Of UltraCheckEditor)(form, "chkFlatMode").Enabled)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AppearanceEditors_SetEveryColumnsCellAppearance()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Find(Of UltraColorPicker)(form, "ucpBackColor").Color = Color.Yellow
+            Find(Of UltraColorPicker)(form, "ucpForeColor").Color = Color.Navy
+            Find(Of UltraColorPicker)(form, "ucpBackColor2").Color = Color.White
+            Find(Of UltraComboEditor)(form, "cboGradientStyle").Value = GradientStyle.Vertical
+            Find(Of UltraComboEditor)(form, "cboHatchStyle").Value = BackHatchStyle.Cross
+            For Each column In Columns(form)
+                Assert.Equal(Color.Yellow, column.CellAppearance.BackColor)
+                Assert.Equal(Color.Navy, column.CellAppearance.ForeColor)
+                Assert.Equal(Color.White, column.CellAppearance.BackColor2)
+                Assert.Equal(GradientStyle.Vertical, column.CellAppearance.BackGradientStyle)
+                Assert.Equal(BackHatchStyle.Cross, column.CellAppearance.BackHatchStyle)
+            Next
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+End Class
