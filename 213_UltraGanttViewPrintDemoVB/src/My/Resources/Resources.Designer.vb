@@ -31,11 +31,5 @@ Namespace My.Resources
             End Set
         End Property
 
-        Friend ReadOnly Property ResourceManager() As String
-            Get
-                Return ResourceManager.GetString("ResourceManager", resourceCulture)
-            End Get
-        End Property
-
     End Module
 End Namespace
