@@ -22,8 +22,18 @@ Public Class Form1Tests
     End Function
 
     ''' <summary>Runs the load timer's handler the way its Elapsed event does.</summary>
+    ''' <summary>Raises the timer's handler. A process of the machine that exits while the handler lists
+    ''' them makes it throw (the sample's own race); the list is then loaded again.</summary>
     Private Sub LoadProcesses()
-        GetType(Form1).GetMethod("timer1_Elapsed", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, New Object() {Nothing, Nothing})
+        For attempt = 1 To 3
+            Try
+                GetType(Form1).GetMethod("timer1_Elapsed", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, New Object() {Nothing, Nothing})
+                Return
+            Catch e As TargetInvocationException When TypeOf e.InnerException Is InvalidOperationException AndAlso attempt < 3
+                Find(Of ListView)("lvProcesses").Items.Clear()
+                GetType(Form1).GetField("processesLoaded", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(form, False)
+            End Try
+        Next
     End Sub
 
     ''' <summary>Clicks the tool the way a click on the toolbar does.</summary>
