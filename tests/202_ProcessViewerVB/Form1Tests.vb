@@ -14,6 +14,10 @@ Public Class Form1Tests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        ' The form's load timer outlives the form (it belongs to no container): stop it, or it keeps
+        ' posting to the closed form for the rest of the run.
+        form.timer1.Enabled = False
+        form.timer1.Dispose()
         form.Close()
     End Sub
 
