@@ -17,7 +17,7 @@ runner="$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
 mapfile -t assemblies < <(ls tests/bin/*/*.Tests.dll)
 rm -f tests/bin/results.xml
 status=0
-xvfb-run -a mono "$runner" "${assemblies[@]}" -noshadow -parallel none -xml tests/bin/results.xml || status=$?
+timeout 2400 xvfb-run -a mono "$runner" "${assemblies[@]}" -noshadow -parallel none -xml tests/bin/results.xml || status=$?
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
 r = ET.parse('tests/bin/results.xml').getroot()
