@@ -24,11 +24,7 @@ namespace Infragistics.Shared
 		/// is not signed with the vendor's key, so it shares a key with nothing but itself and the callers' checks stay in force.</summary>
 		public static bool HasSamePublicKey(Type type)
 		{
-			byte[] own = typeof(DisposableObject).Assembly.GetName().GetPublicKeyToken() ?? new byte[0];
-			if (type != null && type.Assembly == typeof(DisposableObject).Assembly)
-				return true;
-			byte[] other = type == null ? null : type.Assembly.GetName().GetPublicKeyToken() ?? new byte[0];
-			return other != null && own.Length > 0 && System.Linq.Enumerable.SequenceEqual(own, other);
+			return type != null && (type.Assembly == typeof(DisposableObject).Assembly || HasSamePublicKey(type.Assembly.GetName()));
 		}
 
 		/// <summary>True when the assembly carries the same public key token as this library.</summary>

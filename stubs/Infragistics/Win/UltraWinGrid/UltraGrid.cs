@@ -367,8 +367,8 @@ namespace Infragistics.Win.UltraWinGrid
 				if (string.IsNullOrEmpty(this.dataMember) && dataSet != null && dataSet.Tables.Count > 0)
 					return dataSet.Tables[0].TableName;
 				// A member that names the source's own top list (an UltraDataSource's root band) binds that list.
-				if (!string.IsNullOrEmpty(this.dataMember) && this.dataSource != null && dataSet == null
-					&& ListBindingHelper.GetList(this.dataSource) is ITypedList && ((ITypedList)ListBindingHelper.GetList(this.dataSource)).GetListName(null) == this.dataMember)
+				ITypedList topList = this.dataSource == null || dataSet != null ? null : ListBindingHelper.GetList(this.dataSource) as ITypedList;
+				if (!string.IsNullOrEmpty(this.dataMember) && topList != null && topList.GetListName(null) == this.dataMember)
 					return string.Empty;
 				return this.dataMember ?? string.Empty;
 			}
