@@ -2058,14 +2058,14 @@ namespace AppointmentDialog2007_CS
 
 					recurrenceDialog.ShowDialog( );
 
-					if ( recurrenceDialog.Result == RecurrenceDialogResult.Ok ||
+					if ( recurrenceDialog.Result == RecurrenceDialogResult.OK ||
 						 recurrenceDialog.Result == RecurrenceDialogResult.RemoveRecurrence )
 					{
 						// Both Ok and RemoveRecurrence replace the dialog's recurrence. Ok stores
 						// a copy of the new one, and Remove leaves null.
 						this.recurrence = null;
 
-						if ( recurrenceDialog.Result == RecurrenceDialogResult.Ok )
+						if ( recurrenceDialog.Result == RecurrenceDialogResult.OK )
 						{
 							this.recurrence = new AppointmentRecurrence();
 							this.recurrence.InitializeFrom(recurrenceDialog.Recurrence, false);

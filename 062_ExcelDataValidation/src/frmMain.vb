@@ -37,6 +37,16 @@ Partial Public Class frmMain
 
         Me.InitializeComponent()
 
+        ' The handlers below are wired nowhere else (InitializeComponent leaves them out).
+        AddHandler Me.Load, AddressOf frmMain_Load
+        AddHandler btnCreateAndOpen.Click, AddressOf btnCreateAndOpen_Click
+        AddHandler cboRuleType.ValueChanged, AddressOf cboRuleType_ValueChanged
+        AddHandler cboOneConstraintCriteria.ValueChanged, AddressOf cboOneConstraintCriteria_ValueChanged
+        AddHandler cboTwoConstraintCriteria.ValueChanged, AddressOf cboTwoConstraintCriteria_ValueChanged
+        For Each page As Control In New Control() {ultraTabPageControl1, ultraTabPageControl2, ultraTabPageControl3, ultraTabPageControl4, ultraTabPageControl5}
+            AddHandler page.Paint, AddressOf tab_Paint
+        Next
+
     End Sub
 
 #End Region

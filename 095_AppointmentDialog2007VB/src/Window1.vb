@@ -597,7 +597,7 @@ Friend Class Utilities
         Return New TimeSpan(minimumDifference, 0, 0, 0)
     End Function
 
-    Friend Shared Function GetRecurrencePatternDaysOfWeekFromDayOfWeek(ByVal dayOfWeek As DayOfWeek) As RecurrencePatternDaysOfWeek
+    Friend Shared Function GetRecurrencePatternDaysOfWeekFromDayOfWeek(ByVal dayOfWeek As System.DayOfWeek) As RecurrencePatternDaysOfWeek
         Dim dow As Integer = CInt(dayOfWeek)
         ' Sunday (0) maps to 1 and Saturday (6) maps to 64.
         Return CType(CInt(Math.Pow(2, dow)), RecurrencePatternDaysOfWeek)

@@ -139,7 +139,7 @@ Partial Public Class TouchForm
         Me.ultraLabel_UltraOptionSet.ForeColor = If(Me.ultraOptionSet.CheckedItem.DataValue.ToString() = "Red", Color.Red, Color.Blue)
     End Sub
 
-    Private Sub UltraFontNameEditor_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UltraFontNameEditor_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ultraFontNameEditor.ValueChanged
         Me.ultraLabel_UltraFontNameEditor.Appearance.FontData.Name = Me.ultraFontNameEditor.Value.ToString()
     End Sub
 

@@ -103,7 +103,7 @@ Partial Public Class NotesDataBinding
         e.Layout.Override.MinRowHeight = 50
         ' This matches MaxSelectedRows = 1 from the designer, so one grid row corresponds to
         ' one calendar owner.
-        e.Layout.Override.SelectTypeRow = SelectType.Single
+        e.Layout.Override.SelectTypeRow = Infragistics.Win.UltraWinGrid.SelectType.Single
     End Sub
 
 #End Region

@@ -99,7 +99,7 @@ Public Class Form1
 
 	Private Sub ultraTree1_AfterDataNodesCollectionPopulated(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinTree.AfterDataNodesCollectionPopulatedEventArgs) Handles ultraTree1.AfterDataNodesCollectionPopulated
 		'now go and autosize all columns because they may have changed.
-		Dim nodeColumn As TreeColumn
+		Dim nodeColumn As UltraTreeNodeColumn
 		' ColumnSetResolved is the column set actually in effect for these nodes, whether it was
 		' set explicitly or generated.
 		For Each nodeColumn In e.Nodes.ColumnSetResolved.Columns

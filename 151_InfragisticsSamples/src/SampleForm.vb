@@ -151,8 +151,8 @@ Partial Public Class SampleForm
             group1.Settings.Style = GroupStyle.Default
             ' The relative path is resolved against the current working directory. If the file is
             ' absent, the Bitmap constructor throws.
-            group1.ItemSettings.AppearancesLarge.Appearance.Image = New Bitmap("..\Images\IGIcon.ico")
-            group1.ItemSettings.AppearancesSmall.Appearance.Image = New Bitmap("..\Images\IGIcon.ico")
+            group1.ItemSettings.AppearancesLarge.Appearance.Image = New Bitmap(IO.Path.Combine("..", "Images", "IGIcon.ico"))
+            group1.ItemSettings.AppearancesSmall.Appearance.Image = New Bitmap(IO.Path.Combine("..", "Images", "IGIcon.ico"))
         End If
 
         ' Initialize UltraComboEditor.

@@ -275,7 +275,7 @@ Public Class TabSettingsCombo
 
             ' if the TabSettings property is changing update 
             ' the list contents
-            If TypeOf info.PropId Is TabbedMdiPropertyIds AndAlso CInt(info.PropId) = TabbedMdiPropertyIds.TabSettings Then
+            If TypeOf info.PropId Is TabbedMdiPropertyIds AndAlso CInt(CObj(info.PropId)) = TabbedMdiPropertyIds.TabSettings Then
                 Me.IsListDirty = True
             End If
         End If
@@ -437,7 +437,7 @@ Public Class TabGroupSettingsCombo
 
             ' if the TabGroupSettings property is changing update 
             ' the list contents
-            If TypeOf info.PropId Is TabbedMdiPropertyIds AndAlso CInt(info.PropId) = TabbedMdiPropertyIds.TabGroupSettings Then
+            If TypeOf info.PropId Is TabbedMdiPropertyIds AndAlso CInt(CObj(info.PropId)) = TabbedMdiPropertyIds.TabGroupSettings Then
                 Me.IsListDirty = True
             End If
         End If

@@ -16,7 +16,7 @@ Public Class frmActiveRental
     ''' Resources are found three folders above the startup folder, so moving the executable breaks
     ''' every file lookup.
     ''' </summary>
-    Private RESOURCE_PATH As String = Application.StartupPath & "\..\..\..\Resources\"
+    Private RESOURCE_PATH As String = Application.StartupPath & "/../../../Resources/"
 
     'Constructor
     Public Sub New()
@@ -87,7 +87,7 @@ Public Class frmActiveRental
 
             ' Define an image background and an image background style.
             Dim bmpGroups As Image = _
-              Image.FromFile(RESOURCE_PATH & "Bitmaps\maptile.bmp")
+              Image.FromFile(RESOURCE_PATH & "Bitmaps/maptile.bmp")
 
             With .Appearance
                 .ImageBackground = bmpGroups
@@ -120,14 +120,14 @@ Public Class frmActiveRental
                     ' Add Icons to the Services group.
                     If grpFolder.Key = "Services" Then
                         ' Store the path to the icon in a variable.
-                        strIconPath = RESOURCE_PATH & "Icons\" & _
+                        strIconPath = RESOURCE_PATH & "Icons/" & _
                                        itmEntry.Key & ".ico"
                     End If
 
                     ' Add Bitmaps to the Locations group.
                     If grpFolder.Key = "Locations" Then
                         ' Store the path to the bitmap in a variable.
-                        strIconPath = RESOURCE_PATH & "Bitmaps\" & _
+                        strIconPath = RESOURCE_PATH & "Bitmaps/" & _
                                       itmEntry.Key & ".bmp"
                     End If
 
@@ -150,7 +150,7 @@ Public Class frmActiveRental
             Next
 
             ' Add the 'Submit' icon to the image lists
-            strIconPath = RESOURCE_PATH & "Icons\Submit.ico"
+            strIconPath = RESOURCE_PATH & "Icons/Submit.ico"
 
             ' Load the image.
             bmpIcons = Image.FromFile(strIconPath)
@@ -178,7 +178,7 @@ Public Class frmActiveRental
 
             ' Define an image background and an image background style.
             Dim bmpGroups As Bitmap = _
-              Bitmap.FromFile(RESOURCE_PATH & "Bitmaps\maptile.bmp")
+              Bitmap.FromFile(RESOURCE_PATH & "Bitmaps/maptile.bmp")
 
             With .Appearance
                 .ImageBackground = bmpGroups
@@ -210,7 +210,7 @@ Public Class frmActiveRental
 
                     ' Store the path to the icon in a variable.
                     strIconsPath = _
-                        RESOURCE_PATH & "Bitmaps\Cars\" & _
+                        RESOURCE_PATH & "Bitmaps/Cars/" & _
                         itmEntry.Key & ".bmp"
 
                     ' Load the image.

@@ -1,5 +1,11 @@
 Public Class frmOptions
 
+    ' InitializeUI hooks the check boxes and disables OK until something changes; nothing called it.
+    Public Sub New()
+        InitializeComponent()
+        InitializeUI()
+    End Sub
+
     Private Sub cmdOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOk.Click
 
         DialogResult = Windows.Forms.DialogResult.OK

@@ -1,5 +1,4 @@
 using Infragistics.Extension.Models;
-using Infragistics.Samples.Framework;
 using System;
 using System.Collections;
 using System.Collections.Generic;

@@ -24,7 +24,7 @@ Public Class TouchForm
     ''' ExecutablePath includes the file name, so the first ".." drops it. Example:
     ''' C:\s\p\bin\Debug\app.exe resolves to C:\s\p\Images\.
     ''' </summary>
-    Private ReadOnly _imagePath As String = Application.ExecutablePath & "\..\..\..\..\Images\"
+    Private ReadOnly _imagePath As String = Path.GetFullPath(Application.ExecutablePath & "/../../../../Images/")
     Private Const ImageSuffix As String = ".png"
 #End Region 'TouchForm Private variables
 
@@ -152,7 +152,8 @@ Public Class TouchForm
         ' For items that represent files we add the icon of the file to the ImageList
         ' and assign it to the appearance of the item
         '
-        Dim dirInfo As New DirectoryInfo("C:\")
+        ' The root of the drive the program runs from (C:\ when it runs from C:).
+        Dim dirInfo As New DirectoryInfo(Path.GetPathRoot(Application.ExecutablePath))
         Dim dirs As DirectoryInfo() = dirInfo.GetDirectories()
         Dim files As FileInfo() = dirInfo.GetFiles()
         Dim dir As DirectoryInfo

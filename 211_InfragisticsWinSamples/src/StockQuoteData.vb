@@ -157,7 +157,8 @@ Public Class StockQuoteData
     End Function
 
     Public Shared Function GetWebServiceUnavailableMessage(ByVal pollingInterval As Integer) As String
-        Return String.Format("<span style=""font-weight:bold_x003B_"">{0}<span style=""font-weight:normal_x003B_""> ({1})</span><br/><span style=""font-weight:normal_x003B_"">{6}</span><br/><br/><span style=""font-weight:normal_x003B_"">Last: ${2}</span><br/><span style=""font-weight:normal_x003B_"">High: ${3}<br/>Low: ${4}<br/>Volume: {5}<br/></span></span><br/>", pollingInterval)
+        ' The quote text's format (placeholders {0} to {6}) was given only the interval, so String.Format always threw; the message names the interval alone.
+        Return String.Format("<span style=""font-weight:bold_x003B_"">The web service is not available.</span><br/><span style=""font-weight:normal_x003B_"">Trying again in {0} minute(s).</span><br/>", pollingInterval)
 
     End Function
 

@@ -76,7 +76,7 @@ Namespace SamplesExplorer
         ''' Nothing here opens the connection. Fill opens a closed connection itself and closes it
         ''' again when done.
         ''' </summary>
-        Private connNwind As New System.Data.OleDb.OleDbConnection
+        Private connNwind As System.Data.OleDb.OleDbConnection
         Private adapterCustomers As OleDbDataAdapter
 
         ''' <summary>
@@ -84,6 +84,19 @@ Namespace SamplesExplorer
         ''' </summary>
         Public Sub New()
             MyBase.New()
+
+            dsWithEmptyRecords = New DataSet
+            dsWithCustomerRecords = New DataSet
+
+            ' NWind.mdb can't be opened here (no Jet/OleDb under Mono): the NWindDataFile setting
+            ' names a DataSet file of its Customers table (beside the exe) that is read instead;
+            ' the empty set is that table with no rows (no customer is in India).
+            Dim dataFile As String = System.Configuration.ConfigurationManager.AppSettings("NWindDataFile")
+            If Not String.IsNullOrEmpty(dataFile) Then
+                dsWithCustomerRecords.ReadXml(System.IO.Path.Combine(System.IO.Path.GetDirectoryName(New Uri(GetType(CustomersData).Assembly.CodeBase).LocalPath), dataFile))
+                dsWithEmptyRecords.Tables.Add(dsWithCustomerRecords.Tables("Customers").Clone())
+                Return
+            End If
 
             Dim strConnection As New StringBuilder
 
@@ -97,10 +110,8 @@ Namespace SamplesExplorer
 
             ' This must be set before the adapters below are created, because each one queries the
             ' database immediately.
+            connNwind = New System.Data.OleDb.OleDbConnection
             connNwind.ConnectionString = strConnection.ToString
-
-            dsWithEmptyRecords = New DataSet
-            dsWithCustomerRecords = New DataSet
 
             ' create the data adapter for the table
             ' we go the populated recordset into dsWithCustomerRecords

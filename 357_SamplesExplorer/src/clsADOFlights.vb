@@ -32,8 +32,12 @@ Public Class clsADOFlights
 
     Public Sub New()
 
+        ' Flights.mdb can't be opened here (no Jet/OleDb under Mono): the FlightsDataFile setting
+        ' names a DataSet file of the same three tables (beside the exe) that is read instead.
+        Dim dataFile As String = System.Configuration.ConfigurationManager.AppSettings("FlightsDataFile")
+
         ' Make sure directories are set up
-        If clsSamplesPath.DirectoriesFound = False Then
+        If clsSamplesPath.DirectoriesFound = False AndAlso String.IsNullOrEmpty(dataFile) Then
             ' Returns before any connection or data set exists, so DBExists stays False.
             Exit Sub
         End If
@@ -46,13 +50,17 @@ Public Class clsADOFlights
         Try
 
             ' Create a connection
-            CreateConnection()
+            If String.IsNullOrEmpty(dataFile) Then CreateConnection()
 
             ' Create a data set
             CreateDataSet()
 
             ' Create data adapters
-            CreateDataAdapters()
+            If String.IsNullOrEmpty(dataFile) Then
+                CreateDataAdapters()
+            Else
+                m_dsSample.ReadXml(System.IO.Path.Combine(System.IO.Path.GetDirectoryName(New Uri(GetType(clsADOFlights).Assembly.CodeBase).LocalPath), dataFile))
+            End If
 
             ' Create data relations
             CreateDataRelations()

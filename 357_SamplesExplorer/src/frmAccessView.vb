@@ -346,14 +346,14 @@ Public Class frmAccessView
 
 			Dim graphicsPath As String = clsSamplesPath.GraphicsPath
 			With gridAccessViewOuter.DisplayLayout.Appearance
-				.ImageBackground = Image.FromFile(graphicsPath & "\Backgrounds\nasa_saturn_montage.jpg")
+				.ImageBackground = Image.FromFile(graphicsPath & "/Backgrounds/nasa_saturn_montage.jpg")
 				' Tiling from the form origin makes the images in the two grids line up across
 				' their borders.
 				.ImageBackgroundOrigin = Infragistics.Win.ImageBackgroundOrigin.Form
 				.ImageBackgroundStyle = Infragistics.Win.ImageBackgroundStyle.Tiled
 			End With
 			With gridAccessViewInner.DisplayLayout.Appearance
-				.ImageBackground = Image.FromFile(graphicsPath & "\Backgrounds\nasa_saturn_montage.jpg")
+				.ImageBackground = Image.FromFile(graphicsPath & "/Backgrounds/nasa_saturn_montage.jpg")
 				.ImageBackgroundOrigin = Infragistics.Win.ImageBackgroundOrigin.Form
 				.ImageBackgroundStyle = Infragistics.Win.ImageBackgroundStyle.Tiled
 
@@ -383,7 +383,7 @@ Public Class frmAccessView
 
 			With .Appearance
 				Dim graphicsPath As String = clsSamplesPath.GraphicsPath
-				.ImageBackground = Image.FromFile(graphicsPath & "\Backgrounds\nasa_saturn_montage.jpg")
+				.ImageBackground = Image.FromFile(graphicsPath & "/Backgrounds/nasa_saturn_montage.jpg")
 				.ImageBackgroundOrigin = Infragistics.Win.ImageBackgroundOrigin.Form
 				.ImageBackgroundStyle = Infragistics.Win.ImageBackgroundStyle.Tiled
 

@@ -125,7 +125,7 @@ Public Class frmColumnSizing
 
 
             With gridColumnSizing.DisplayLayout.Appearance
-                .ImageBackground = Image.FromFile(strNewGraphicPath & "\Backgrounds\" & "nasa_saturn_montage.jpg")
+                .ImageBackground = Image.FromFile(strNewGraphicPath & "/Backgrounds/" & "nasa_saturn_montage.jpg")
                 .ImageBackgroundOrigin = ImageBackgroundOrigin.Form
                 .ImageBackgroundStyle = ImageBackgroundStyle.Tiled
             End With

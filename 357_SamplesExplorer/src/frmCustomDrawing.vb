@@ -24,7 +24,7 @@ Public Class frmCustomDrawing
         gridCustomDrawing.AlphaBlendMode = AlphaBlendMode.Enabled
 
         Dim path As String = clsSamplesPath.GraphicsPath
-        Me.m_image = CType(Image.FromFile(path & "\Pictures\spaceship.bmp"), Bitmap)
+        Me.m_image = CType(Image.FromFile(path & "/Pictures/spaceship.bmp"), Bitmap)
         ' White pixels become see-through, so only the ship covers the grid.
         Me.m_image.MakeTransparent(Color.White)
 
@@ -111,7 +111,7 @@ Public Class frmCustomDrawing
 
         Dim path As String = clsSamplesPath.GraphicsPath
         With Me.gridCustomDrawing.DisplayLayout.Appearance
-            .ImageBackground = Image.FromFile(path & "\Backgrounds\nasa_tritan_neptune_720.jpg")
+            .ImageBackground = Image.FromFile(path & "/Backgrounds/nasa_tritan_neptune_720.jpg")
             ' Anchoring and stretching over the whole control lets the picture show through the
             ' translucent cells and headers.
             .ImageBackgroundOrigin = ImageBackgroundOrigin.Control

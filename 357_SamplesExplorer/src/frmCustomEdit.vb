@@ -322,7 +322,7 @@ Public Class frmCustomEdit
             'load background graphic to appearance
             Dim strFile As String = clsSamplesPath.GraphicsPath
             With Me.gridCustomEdit.DisplayLayout.Appearance
-                .ImageBackground = Image.FromFile(strFile + "\Backgrounds\nasa_saturn_montage.jpg")
+                .ImageBackground = Image.FromFile(strFile + "/Backgrounds/nasa_saturn_montage.jpg")
                 .ImageBackgroundOrigin = Infragistics.Win.ImageBackgroundOrigin.Form
                 .ImageBackgroundStyle = ImageBackgroundStyle.Tiled
             End With ' Me.gridCustomEdit.DisplayLayout.Appearance

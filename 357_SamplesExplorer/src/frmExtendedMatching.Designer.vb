@@ -1,4 +1,5 @@
 Namespace SamplesExplorer
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmExtendedMatching
     Inherits System.Windows.Forms.Form
 

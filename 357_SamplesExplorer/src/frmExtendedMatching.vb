@@ -65,7 +65,7 @@ Public Class frmExtendedMatching
     Private Sub chkEnableAlphaBlending_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEnableAlphaBlending.CheckedChanged
 
         If Me.chkEnableAlphaBlending.Checked = True Then
-            Const strPicture As String = "\Backgrounds\nasa_saturn_montage.jpg"
+            Const strPicture As String = "/Backgrounds/nasa_saturn_montage.jpg"
 
             With Me.gridSearch.DisplayLayout.Appearance
                 .ImageBackground = Image.FromFile(clsSamplesPath.GraphicsPath & strPicture)

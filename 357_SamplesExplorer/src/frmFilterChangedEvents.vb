@@ -75,7 +75,8 @@ Public Class frmFilterChangedEvents
         Dim version As String = "20.2"
         key = key.OpenSubKey(String.Format("Infragistics\NetAdvantage\Net\Full\WinForms\CLR4x\Version{0}\WinDataDir", version), False)
         ' The folder path is the default (unnamed) value of the key.
-        Dim path As String = TryCast(key.GetValue(String.Empty), String)
+        ' Without the registry key (under Mono) the WinDataDir setting names the data folder beside the exe.
+        Dim path As String = If(key Is Nothing, System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, System.Configuration.ConfigurationManager.AppSettings("WinDataDir")), TryCast(key.GetValue(String.Empty), String))
 
         ' For Infragistics' Grid control, it is easy to bind to the DataTable returned by the ParseUNDataXML method, 
         'because UltraGrid has a collection of columns (Displaylayout.Bands[0].Columns) that you can use to further extend or limit the columns that are displayed.

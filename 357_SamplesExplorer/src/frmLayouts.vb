@@ -85,13 +85,13 @@ Private Sub chkEnableAlphaBlending_CheckedChanged(ByVal sender As Object, ByVal 
         Dim strPicPath As String = clsSamplesPath.GraphicsPath
         With gridOne.DisplayLayout.Appearance
 
-            .ImageBackground = Image.FromFile(strPicPath & "\Backgrounds\nasa_saturn_montage.jpg")
+            .ImageBackground = Image.FromFile(strPicPath & "/Backgrounds/nasa_saturn_montage.jpg")
             .ImageBackgroundOrigin = ImageBackgroundOrigin.Container
             .ImageBackgroundStyle = ImageBackgroundStyle.Stretched
         End With
 
         With gridTwo.DisplayLayout.Appearance
-            .ImageBackground = Image.FromFile(strPicPath & "\Backgrounds\nasa_saturn_montage.jpg")
+            .ImageBackground = Image.FromFile(strPicPath & "/Backgrounds/nasa_saturn_montage.jpg")
             .ImageBackgroundOrigin = ImageBackgroundOrigin.Container
             .ImageBackgroundStyle = ImageBackgroundStyle.Stretched
         End With

@@ -5,7 +5,7 @@ Public Class frmPrintDemo
 
 #Region "Variables"
 
-    Private Const IMAGE_BACKGROUND As String = "\Backgrounds\nasa_eagle_wide.jpg"
+    Private Const IMAGE_BACKGROUND As String = "/Backgrounds/nasa_eagle_wide.jpg"
 
 #End Region ' Variables
 

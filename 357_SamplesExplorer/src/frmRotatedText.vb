@@ -83,7 +83,7 @@ Public Class frmRotatedText
                 ' Image.FromFile throws if the file is missing, and it keeps the file open while
                 ' the image lives.
                 .ImageBackground = Image.FromFile( _
-                    strGraphicsPath & "\Backgrounds\nasa_saturn_montage.jpg")
+                    strGraphicsPath & "/Backgrounds/nasa_saturn_montage.jpg")
                 ' Positions the picture relative to the grid as a whole and stretches it, so rows
                 ' and headers each show their own part of one picture.
                 .ImageBackgroundOrigin = Infragistics.Win.ImageBackgroundOrigin.Container

@@ -163,7 +163,7 @@ Public Class frmRowProperties
             With Me.gridRowProperties.DisplayLayout.Appearance
                 ' FromFile throws if the image is not under GraphicsPath. Each check loads a fresh
                 ' image.
-                .ImageBackground = System.Drawing.Bitmap.FromFile(sPath & "\Backgrounds\nasa_saturn_montage.jpg")
+                .ImageBackground = System.Drawing.Bitmap.FromFile(sPath & "/Backgrounds/nasa_saturn_montage.jpg")
                 ' Form origin aligns the tiles to the form rather than to each element.
                 .ImageBackgroundOrigin = Infragistics.Win.ImageBackgroundOrigin.Form
                 .ImageBackgroundStyle = Infragistics.Win.ImageBackgroundStyle.Tiled

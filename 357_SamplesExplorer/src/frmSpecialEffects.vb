@@ -85,7 +85,7 @@ Public Class frmSpecialEffects
         Dim strGraphicsPath As String = clsSamplesPath.GraphicsPath
 
         With Me.gridSpecialEffects.DisplayLayout.Appearance
-            .ImageBackground = Image.FromFile(strGraphicsPath + "\Backgrounds\TiledCircles.bmp")
+            .ImageBackground = Image.FromFile(strGraphicsPath + "/Backgrounds/TiledCircles.bmp")
             .ImageBackgroundOrigin = ImageBackgroundOrigin.Container
             .ImageBackgroundStyle = ImageBackgroundStyle.Centered
         End With

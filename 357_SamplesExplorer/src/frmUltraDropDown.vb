@@ -11,7 +11,7 @@ Public Class frmUltraDropDown
         If chkEnableAlphaBlending.Checked Then
             Dim graphicsPath As String = clsSamplesPath.GraphicsPath()
             With Me.ultraGrid1.DisplayLayout.Appearance
-                .ImageBackground = Image.FromFile(graphicsPath + "\Backgrounds\globe.jpg")
+                .ImageBackground = Image.FromFile(graphicsPath + "/Backgrounds/globe.jpg")
                 ' The image is placed relative to the form, not to each element.
                 .ImageBackgroundOrigin = Infragistics.Win.ImageBackgroundOrigin.Form
                 .ImageBackgroundStyle = Infragistics.Win.ImageBackgroundStyle.Stretched

@@ -246,7 +246,7 @@ namespace SamplesBrowser.Tests
 					UltraGrid grid = Get<UltraGrid>(dialog, "ugErrorsList");
 
 					Assert.Equal(ValidationManager.Errors.Count, grid.Rows.Count);
-					UltraGridRow missing = grid.Rows.Single(r => (ErrorType)r.Cells["ErrorType"].Value == ErrorType.AssemblyFileForProjectNotFound);
+					UltraGridRow missing = grid.Rows.Single(r => (SamplesBrowser.Validation.ErrorType)r.Cells["ErrorType"].Value == SamplesBrowser.Validation.ErrorType.AssemblyFileForProjectNotFound);
 					Assert.Contains("Missing.csproj", missing.Cells["Description"].Text);
 					dialog.Close();
 				}

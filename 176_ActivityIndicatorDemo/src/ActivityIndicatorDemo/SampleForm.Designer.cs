@@ -328,7 +328,6 @@ namespace ActivityIndicatorDemo
             this.Controls.Add(this._CardView_UltraFormManager_Dock_Area_Top);
             this.Controls.Add(this._CardView_UltraFormManager_Dock_Area_Bottom);
             this.Name = "Form1";
-            this.Load += new System.EventHandler(this.Form1Load);
             ((System.ComponentModel.ISupportInitialize)(this.ultraFormManager1)).EndInit();
             this.MainPanel.ClientArea.ResumeLayout(false);
             this.MainPanel.ResumeLayout(false);

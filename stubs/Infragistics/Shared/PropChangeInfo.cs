@@ -20,6 +20,24 @@ namespace Infragistics.Shared
 		public Enum PropId { get; private set; }
 		public PropChangeInfo Trigger { get; private set; }
 
+		/// <summary>The first notice down the trigger chain (this one first) about the property, or null.</summary>
+		public PropChangeInfo FindPropId(Enum propId)
+		{
+			for (PropChangeInfo info = this; info != null; info = info.Trigger)
+				if (object.Equals(info.PropId, propId))
+					return info;
+			return null;
+		}
+
+		/// <summary>The source of the first notice down the trigger chain (this one first) whose source is of the type, or null.</summary>
+		public object FindSource(Type type)
+		{
+			for (PropChangeInfo info = this; info != null; info = info.Trigger)
+				if (type.IsInstanceOfType(info.Source))
+					return info.Source;
+			return null;
+		}
+
 		/// <summary>The first notice down the trigger chain (this one first) whose source is the object; with null, the notice the chain started from (the last one).</summary>
 		public PropChangeInfo FindTrigger(object source)
 		{

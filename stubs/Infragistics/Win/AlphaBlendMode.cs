@@ -6,5 +6,7 @@ namespace Infragistics.Win
 		Optimized,
 		Disabled,
 		Standard,
+		Enabled,
+		CopyWithAlpha,
 	}
 }

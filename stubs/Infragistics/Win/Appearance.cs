@@ -44,6 +44,8 @@ namespace Infragistics.Win
         public ImageBackgroundOrigin ImageBackgroundOrigin { get; set; }
         public Color BorderColor3DBase { get; set; }
         public Color BackColorDisabled { get; set; }
+        public Color BorderColor2 { get; set; }
+        public Color ForeColorDisabled { get; set; }
         public Alpha BorderAlpha { get; set; }
         private object image;
         private Image imageBackground;
@@ -65,7 +67,20 @@ namespace Infragistics.Win
         public ImageBackgroundStretchMargins ImageBackgroundStretchMargins { get; set; }
         public VAlign TextVAlign { get; set; }
         public string TextVAlignAsString { get; set; }
-        public FontData FontData { get; } = new FontData();
+        private FontData fontData = new FontData();
+
+        public FontData FontData
+        {
+            get { return this.fontData; }
+        }
+
+        /// <summary>A copy of this appearance's settings, with its own font data.</summary>
+        public object Clone()
+        {
+            Appearance copy = (Appearance)this.MemberwiseClone();
+            copy.fontData = this.fontData.Copy();
+            return copy;
+        }
         public GradientAlignment BackGradientAlignment { get; set; }
         public ImageBackgroundStyle ImageBackgroundStyle { get; set; }
         public TextTrimming TextTrimming { get; set; }

@@ -20,5 +20,9 @@ namespace Infragistics.Win
 			string key;
 			return this.keys.TryGetValue(item, out key) ? key : item.GetHashCode().ToString();
 		}
+		public bool Exists(string key)
+		{
+			return this.Contains(key);
+		}
 	}
 }

@@ -16,6 +16,8 @@ namespace Infragistics.Win
 
 		public ValueListItemsCollection ValueListItems { get; private set; }
 
+		public DropDownResizeHandleStyle DropDownResizeHandleStyle { get; set; }
+
 		/// <summary>A value list given where a bindable one is asked for: the same items.</summary>
 		public static implicit operator BindableValueList(ValueList list)
 		{
@@ -36,6 +38,29 @@ namespace Infragistics.Win
 		{
 			foreach (ValueListItem item in this.ValueListItems)
 				item.CheckState = checkState;
+		}
+
+		public CheckState GetCheckState(int index)
+		{
+			return this.ValueListItems[index].CheckState;
+		}
+
+		public void SetCheckState(int index, CheckState checkState)
+		{
+			this.ValueListItems[index].CheckState = checkState;
+		}
+
+		/// <summary>The data values of the checked items.</summary>
+		public System.Collections.IList Value
+		{
+			get
+			{
+				System.Collections.ArrayList values = new System.Collections.ArrayList();
+				foreach (ValueListItem item in this.ValueListItems)
+					if (item.CheckState == CheckState.Checked)
+						values.Add(item.DataValue);
+				return values;
+			}
 		}
 
 		internal void OnCheckStateChanged(ValueListItem item)

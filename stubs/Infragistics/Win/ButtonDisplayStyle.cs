@@ -4,6 +4,7 @@ namespace Infragistics.Win
 	public enum ButtonDisplayStyle
 	{
 		Always,
-		OnMouseEnter
+		OnMouseEnter,
+		Never
 	}
 }

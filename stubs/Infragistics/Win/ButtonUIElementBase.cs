@@ -21,6 +21,12 @@ namespace Infragistics.Win
 				this.ElementClick(this, new UIElementEventArgs(this));
 		}
 
+		/// <summary>What a click of the control on the element does: raises ElementClick (a check box first moves its state on).</summary>
+		internal virtual void OnClick()
+		{
+			this.OnElementClick();
+		}
+
 		/// <summary>Drawn as a plain push button.</summary>
 		internal virtual void Draw(Graphics graphics, Font font)
 		{

@@ -5,5 +5,6 @@ namespace Infragistics.Win
 	{
 		None,
 		CheckBox,
+		TriStateCheck,
 	}
 }

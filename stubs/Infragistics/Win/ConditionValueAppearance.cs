@@ -4,7 +4,7 @@ using System.Collections.Generic;
 
 namespace Infragistics.Win
 {
-	public class ConditionValueAppearance
+	public class ConditionValueAppearance : IValueAppearance
 	{
 		private readonly List<KeyValuePair<ICondition, Appearance>> items = new List<KeyValuePair<ICondition, Appearance>>();
 

@@ -10,6 +10,17 @@ namespace Infragistics.Win
 			this.value = value;
 		}
 
+		/// <summary>No value given.</summary>
+		public static DefaultableInteger Default
+		{
+			get { return new DefaultableInteger(); }
+		}
+
+		public static DefaultableInteger FromInteger(int value)
+		{
+			return new DefaultableInteger(value);
+		}
+
 		/// <summary>Whether no value was given.</summary>
 		public bool IsDefault
 		{

@@ -4,5 +4,7 @@ namespace Infragistics.Win
 	public enum EditorWithComboValueSource
 	{
 		CheckedItems,
+		Default,
+		SelectedItem,
 	}
 }

@@ -3,6 +3,9 @@ namespace Infragistics.Win
 {
 	public class EditorWithMask : EmbeddableEditorBase
 	{
+		/// <summary>The spin wrap behaviour editors use when theirs is Default.</summary>
+		public static Infragistics.Win.UltraWinEditors.SpinWrapBehavior SpinWrapBehaviorDefault { get; set; }
+
 		public EditorWithMask()
 		{
 		}

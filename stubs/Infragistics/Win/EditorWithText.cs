@@ -10,5 +10,32 @@ namespace Infragistics.Win
 		public EditorWithText(EmbeddableEditorOwnerBase defaultOwner) : base(defaultOwner)
 		{
 		}
+
+		private System.Windows.Forms.TextBox textBox;
+
+		/// <summary>The text box the editor edits in (made on first use unless the hosting control gives its own).</summary>
+		public System.Windows.Forms.TextBox TextBox
+		{
+			get { return this.textBox ?? (this.textBox = new System.Windows.Forms.TextBox()); }
+			internal set { this.textBox = value; }
+		}
+
+		public override int SelectionStart
+		{
+			get { return this.TextBox.SelectionStart; }
+			set { this.TextBox.SelectionStart = value; }
+		}
+
+		public override int SelectionLength
+		{
+			get { return this.TextBox.SelectionLength; }
+			set { this.TextBox.SelectionLength = value; }
+		}
+
+		public override string SelectedText
+		{
+			get { return this.TextBox.SelectedText; }
+			set { this.TextBox.SelectedText = value; }
+		}
 	}
 }

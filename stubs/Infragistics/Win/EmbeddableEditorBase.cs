@@ -37,6 +37,11 @@ namespace Infragistics.Win
 
 		public EmbeddableUIElementBase ElementBeingEdited { get; protected set; }
 
+		/// <summary>The selection in the text being edited (kept as set).</summary>
+		public virtual int SelectionStart { get; set; }
+		public virtual int SelectionLength { get; set; }
+		public virtual string SelectedText { get; set; }
+
 		public virtual bool Focused
 		{
 			get { return false; }
@@ -97,5 +102,7 @@ namespace Infragistics.Win
 			EditorSizeInfo sizeInfo = new EditorSizeInfo(owner, ownerContext);
 			return this.GetSize(ref sizeInfo);
 		}
+		/// <summary>Converts values between the owner (the cell) and the editor (e.g. a check state and the string a column keeps).</summary>
+		public IEditorDataFilter DataFilter { get; set; }
 	}
 }

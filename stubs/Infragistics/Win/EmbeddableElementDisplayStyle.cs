@@ -9,5 +9,6 @@ namespace Infragistics.Win
 		Office2000,
 		OfficeXP,
 		Office2010,
+		Office2003,
 	}
 }

@@ -14,6 +14,12 @@ namespace Infragistics.Win
 		public DefaultableBoolean Underline { get; set; }
 		public DefaultableBoolean Strikeout { get; set; }
 
+		/// <summary>A copy of these settings (used when an appearance is cloned).</summary>
+		internal FontData Copy()
+		{
+			return (FontData)this.MemberwiseClone();
+		}
+
 		/// <summary>Whether the font has this font data applied to the base font (name, size, bold).</summary>
 		public bool IsSameFont(System.Drawing.Font baseFont, System.Drawing.Font font)
 		{

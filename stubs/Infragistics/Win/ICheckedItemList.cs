@@ -6,5 +6,13 @@ namespace Infragistics.Win
 	public interface ICheckedItemList
 	{
 		event EventHandler<EditorCheckedListSettings.CheckStateChangedEventArgs> CheckStateChanged;
+
+		/// <summary>The check state of the item at the index.</summary>
+		System.Windows.Forms.CheckState GetCheckState(int index);
+
+		void SetCheckState(int index, System.Windows.Forms.CheckState checkState);
+
+		/// <summary>The values of the checked items.</summary>
+		System.Collections.IList Value { get; }
 	}
 }

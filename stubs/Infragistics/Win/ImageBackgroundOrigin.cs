@@ -5,5 +5,9 @@ namespace Infragistics.Win
 	{
 		Default,
 		PaddedClientArea,
+		Form,
+		Control,
+		Container,
+		PaddingRectFromBorders,
 	}
 }

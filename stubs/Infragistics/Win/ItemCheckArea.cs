@@ -4,5 +4,7 @@ namespace Infragistics.Win
 	public enum ItemCheckArea
 	{
 		Item,
+		Default,
+		CheckBox,
 	}
 }

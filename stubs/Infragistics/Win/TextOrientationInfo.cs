@@ -4,6 +4,7 @@ namespace Infragistics.Win
 	public class TextOrientationInfo
 	{
 		public static readonly TextOrientationInfo Horizontal = new TextOrientationInfo(0, TextFlowDirection.Horizontal);
+		public static readonly TextOrientationInfo Vertical = new TextOrientationInfo(0, TextFlowDirection.Vertical);
 
 		public TextOrientationInfo(int degrees, TextFlowDirection flowDirection)
 		{

@@ -18,6 +18,9 @@ namespace Infragistics.Win
 		public string ToolTipText { get; set; }
 		public int AutoPopDelay { get; set; }
 
+		/// <summary>Whether tool tips show also when their form is not active (kept as set).</summary>
+		public static DefaultableBoolean ShowAlways { get; set; }
+
 		public void Show()
 		{
 			if (this.tip == null)

@@ -5,6 +5,7 @@ namespace Infragistics.Win
 {
 	public class ToolTipInfo
 	{
+		public System.Drawing.Font Font { get; set; }
 		public string ToolTipText { get; set; }
 		public string ToolTipTitle { get; set; }
 	}

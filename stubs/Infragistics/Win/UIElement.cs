@@ -174,6 +174,14 @@ namespace Infragistics.Win
 			this.DirtyChildElements(true);
 		}
 
+		/// <summary>Repaints the element's area of its control (the stand-in's elements have no children to redraw apart).</summary>
+		public void Invalidate(bool invalidateChildren)
+		{
+			Control control = this.Control;
+			if (control != null)
+				control.Invalidate(this.rect);
+		}
+
 		public void DirtyChildElements(bool invalidate)
 		{
 			this.childElementsDirty = true;

@@ -20,5 +20,6 @@ namespace Infragistics.Win
         TwoColor,
         ThinSolid,
         SolidShade3D,
+        Rounded3,
     }
 }

@@ -15,7 +15,9 @@ namespace Infragistics.Win
         WindowsVistaButton,
         VisualStudio2005Toolbox,
         Office2010Button,
+        Office2010CheckButton,
         Borderless,
         ToolbarButton,
+        Office2007RibbonButton,
     }
 }

@@ -29,6 +29,8 @@ namespace Infragistics.Win
 		public static GlyphInfoBase Office2010RadioButtonGlyphInfo { get; } = new BuiltInGlyphInfo("Office2010RadioButton");
 
 		public System.Drawing.Graphics Graphics { get; set; }
+		/// <summary>The phase being drawn.</summary>
+		public DrawPhase DrawPhase { get; set; }
 		/// <summary>The element being drawn.</summary>
 		public UIElement Element { get; set; }
 		public System.Drawing.Rectangle ElementDrawingRect { get; set; }

@@ -15,6 +15,12 @@ namespace Infragistics.Win
 			get { return false; }
 		}
 
+		// A WinForms timer for the library's UI-thread timers.
+		internal static Timer CreateTimer()
+		{
+			return new Timer();
+		}
+
 		internal static object GetWeakReferenceTarget(WeakReference weakReference)
 		{
 			return weakReference == null ? null : weakReference.Target;

@@ -3,6 +3,7 @@ namespace Infragistics.Win
 {
 	public class ValueList : IValueList
 	{
+		public System.Drawing.Size PreferredDropDownSize { get; set; }
 		private readonly ValueListItemsCollection valueListItems = new ValueListItemsCollection();
 
 		public ValueList()

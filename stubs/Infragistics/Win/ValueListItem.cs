@@ -3,9 +3,15 @@ namespace Infragistics.Win
 {
 	public class ValueListItem
 	{
+		public object Tag { get; set; }
 		private Appearance appearance;
 
 		public ValueListItem()
+		{
+		}
+
+		public ValueListItem(object dataValue)
+			: this(dataValue, dataValue == null ? null : dataValue.ToString())
 		{
 		}
 

@@ -8,6 +8,22 @@ namespace Infragistics.Win
 		/// <summary>Called when an item of the collection changes its CheckState.</summary>
 		internal System.Action<ValueListItem> ItemCheckStateChanged;
 
+		/// <summary>Gives the list these items belong to (a combo editor's own list).</summary>
+		internal System.Func<BindableValueList> ValueListProvider;
+
+		private BindableValueList ownList;
+
+		/// <summary>The list over these items, whose check states it reads and sets.</summary>
+		public BindableValueList ValueList
+		{
+			get
+			{
+				if (this.ValueListProvider != null)
+					return this.ValueListProvider();
+				return this.ownList ?? (this.ownList = new BindableValueList(this));
+			}
+		}
+
 		protected override void InsertItem(int index, ValueListItem item)
 		{
 			if (item != null)
@@ -49,6 +65,11 @@ namespace Infragistics.Win
 				return item;
 			}
 			return this.Add(dataValue, dataValue == null ? null : dataValue.ToString());
+		}
+
+		public void Insert(int index, object dataValue, string displayText)
+		{
+			this.Insert(index, new ValueListItem(dataValue, displayText));
 		}
 
 		public ValueListItem Add(object dataValue, string displayText)

@@ -5,6 +5,9 @@ namespace Infragistics.Win
 {
 	public static class XPThemes
 	{
+		/// <summary>Raised when the system theme changes (never here: the theme does not change under the stand-in).</summary>
+		public static event System.EventHandler ThemeChanged;
+
 		public static bool ThemesSupported
 		{
 			get { return Application.RenderWithVisualStyles; }

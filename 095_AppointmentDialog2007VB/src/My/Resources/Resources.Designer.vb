@@ -519,5 +519,23 @@ Namespace My.Resources
                 Return ResourceManager.GetString("Yearly", resourceCulture)
             End Get
         End Property
+        '''<summary>
+        '''  Looks up a localized string similar to years.
+        '''</summary>
+        Friend ReadOnly Property Years() As String
+            Get
+                Return ResourceManager.GetString("Years", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to months.
+        '''</summary>
+        Friend ReadOnly Property Months() As String
+            Get
+                Return ResourceManager.GetString("Months", resourceCulture)
+            End Get
+        End Property
+        
     End Module
 End Namespace

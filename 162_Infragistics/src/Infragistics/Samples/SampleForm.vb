@@ -92,8 +92,8 @@ Namespace Infragistics.Samples
 				firstGroup.Settings.Style = GroupStyle.Default
 				' The relative path is resolved against the current working directory. The Bitmap
 				' constructor throws if the icon file is not found there.
-				firstGroup.ItemSettings.AppearancesLarge.Appearance.Image = New Bitmap("..\Images\IGIcon.ico")
-				firstGroup.ItemSettings.AppearancesSmall.Appearance.Image = New Bitmap("..\Images\IGIcon.ico")
+				firstGroup.ItemSettings.AppearancesLarge.Appearance.Image = New Bitmap(IO.Path.Combine("..", "Images", "IGIcon.ico"))
+				firstGroup.ItemSettings.AppearancesSmall.Appearance.Image = New Bitmap(IO.Path.Combine("..", "Images", "IGIcon.ico"))
 			End If
 
 			' Add second group's content

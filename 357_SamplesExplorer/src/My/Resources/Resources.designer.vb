@@ -1707,5 +1707,23 @@ Namespace My.Resources
                 Return ResourceManager.GetString("frmXSD_XSDSupport", resourceCulture)
             End Get
         End Property
+        Friend ReadOnly Property frmRepetitivePaste_formName() As String
+            Get
+                Return ResourceManager.GetString("frmRepetitivePaste_formName", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property frmRotatedText_SampleName() As String
+            Get
+                Return ResourceManager.GetString("frmRotatedText_SampleName", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property frmRotatedText_lblDescription_Text() As String
+            Get
+                Return ResourceManager.GetString("frmRotatedText_lblDescription_Text", resourceCulture)
+            End Get
+        End Property
+
     End Module
 End Namespace

@@ -7,5 +7,7 @@ namespace Infragistics.Controls.Barcodes
         Ean8,
         UpcA,
         UpcE,
+        Isbn,
+        UPC,
     }
 }

@@ -4,9 +4,9 @@ using System.Collections.Generic;
 
 namespace Infragistics.Documents.Excel
 {
-	public class DataValidationRuleCollection : IEnumerable<KeyValuePair<ListDataValidationRule, WorksheetRegion>>
+	public class DataValidationRuleCollection : IEnumerable<KeyValuePair<DataValidationRule, WorksheetRegion>>
 	{
-		private readonly List<KeyValuePair<ListDataValidationRule, WorksheetRegion>> rules = new List<KeyValuePair<ListDataValidationRule, WorksheetRegion>>();
+		private readonly List<KeyValuePair<DataValidationRule, WorksheetRegion>> rules = new List<KeyValuePair<DataValidationRule, WorksheetRegion>>();
 
 		public int Count
 		{
@@ -14,12 +14,19 @@ namespace Infragistics.Documents.Excel
 		}
 
 		/// <summary>Applies the rule to the cells of the region.</summary>
-		public void Add(ListDataValidationRule rule, WorksheetRegion region)
+		public void Add(DataValidationRule rule, WorksheetRegion region)
 		{
-			this.rules.Add(new KeyValuePair<ListDataValidationRule, WorksheetRegion>(rule, region));
+			this.rules.Add(new KeyValuePair<DataValidationRule, WorksheetRegion>(rule, region));
 		}
 
-		public IEnumerator<KeyValuePair<ListDataValidationRule, WorksheetRegion>> GetEnumerator()
+		/// <summary>Applies the rule to each region of the references.</summary>
+		public void Add(DataValidationRule rule, WorksheetReferenceCollection references)
+		{
+			foreach (WorksheetRegion region in references)
+				this.Add(rule, region);
+		}
+
+		public IEnumerator<KeyValuePair<DataValidationRule, WorksheetRegion>> GetEnumerator()
 		{
 			return this.rules.GetEnumerator();
 		}

@@ -111,12 +111,8 @@ namespace Infragistics.Documents.Excel
 							SaveFill(sheet.Cell(row.Index + 1, cell.Key + 1), cell.Value.Fill);
 					foreach (WorksheetTable table in worksheet.Tables)
 						SaveTable(sheet, table);
-					foreach (System.Collections.Generic.KeyValuePair<ListDataValidationRule, WorksheetRegion> rule in worksheet.DataValidationRules)
-					{
-						ClosedXML.Excel.IXLDataValidation validation = sheet.Range(rule.Value.ToString(CellReferenceMode.A1, false)).CreateDataValidation();
-						validation.List((rule.Key.ValuesFormula ?? string.Empty).TrimStart('='));
-						validation.ShowErrorMessage = rule.Key.ShowErrorMessageForInvalidValue;
-					}
+					foreach (System.Collections.Generic.KeyValuePair<DataValidationRule, WorksheetRegion> rule in worksheet.DataValidationRules)
+						SaveValidation(sheet.Range(rule.Value.ToString(CellReferenceMode.A1, false)).CreateDataValidation(), rule.Key);
 				}
 				foreach (Worksheet worksheet in this.worksheets)
 					if (worksheet.DisplayOptions.Visibility == WorksheetVisibility.Hidden)
@@ -135,6 +131,12 @@ namespace Infragistics.Documents.Excel
 		/// <summary>Writes the workbook (see Save(Stream)) into a package that the factory opens on the file: each part and relationship is copied into it.</summary>
 		public void Save(string fileName, Infragistics.Documents.Core.Packaging.IPackageFactory packageFactory)
 		{
+			// Without a package factory the workbook is written as by Save(fileName).
+			if (packageFactory == null)
+			{
+				this.Save(fileName);
+				return;
+			}
 			using (System.IO.MemoryStream workbook = new System.IO.MemoryStream())
 			{
 				this.Save(workbook);
@@ -223,6 +225,71 @@ namespace Infragistics.Documents.Excel
 			}
 			if (sorts.Count > 0)
 				xlTable.Sort(string.Join(", ", sorts));
+		}
+
+		/// <summary>Hands a validation rule to ClosedXML: its kind, operator and constraints, and its messages.</summary>
+		private static void SaveValidation(ClosedXML.Excel.IXLDataValidation validation, DataValidationRule rule)
+		{
+			ListDataValidationRule list = rule as ListDataValidationRule;
+			CustomDataValidationRule custom = rule as CustomDataValidationRule;
+			OneConstraintDataValidationRule one = rule as OneConstraintDataValidationRule;
+			TwoConstraintDataValidationRule two = rule as TwoConstraintDataValidationRule;
+			if (list != null)
+			{
+				validation.List((list.ValuesFormula ?? string.Empty).TrimStart('='));
+				validation.InCellDropdown = list.ShowDropdown;
+			}
+			else if (custom != null)
+				validation.Custom((custom.Formula ?? string.Empty).TrimStart('='));
+			else if (one != null)
+			{
+				validation.AllowedValues = ToAllowedValues(one.ValidationCriteria);
+				switch (one.ValidationOperator)
+				{
+					case OneConstraintDataValidationOperator.EqualTo: validation.Operator = ClosedXML.Excel.XLOperator.EqualTo; break;
+					case OneConstraintDataValidationOperator.NotEqualTo: validation.Operator = ClosedXML.Excel.XLOperator.NotEqualTo; break;
+					case OneConstraintDataValidationOperator.GreaterThan: validation.Operator = ClosedXML.Excel.XLOperator.GreaterThan; break;
+					case OneConstraintDataValidationOperator.GreaterThanOrEqualTo: validation.Operator = ClosedXML.Excel.XLOperator.EqualOrGreaterThan; break;
+					case OneConstraintDataValidationOperator.LessThan: validation.Operator = ClosedXML.Excel.XLOperator.LessThan; break;
+					default: validation.Operator = ClosedXML.Excel.XLOperator.EqualOrLessThan; break;
+				}
+				validation.Value = ToConstraint(one.Constraint, one.ValidationCriteria);
+			}
+			else if (two != null)
+			{
+				validation.AllowedValues = ToAllowedValues(two.ValidationCriteria);
+				validation.Operator = two.ValidationOperator == TwoConstraintDataValidationOperator.Between ? ClosedXML.Excel.XLOperator.Between : ClosedXML.Excel.XLOperator.NotBetween;
+				validation.MinValue = ToConstraint(two.LowerConstraint, two.ValidationCriteria);
+				validation.MaxValue = ToConstraint(two.UpperConstraint, two.ValidationCriteria);
+			}
+			else
+				validation.AllowedValues = ClosedXML.Excel.XLAllowedValues.AnyValue;
+			validation.ShowErrorMessage = rule.ShowErrorMessageForInvalidValue;
+			if (list == null)
+				validation.IgnoreBlanks = rule.AllowNull;
+			validation.ErrorStyle = (ClosedXML.Excel.XLErrorStyle)(int)rule.ErrorStyle;
+			validation.ErrorTitle = rule.ErrorMessageTitle ?? string.Empty;
+			validation.ErrorMessage = rule.ErrorMessageDescription ?? string.Empty;
+			validation.InputTitle = rule.InputMessageTitle ?? string.Empty;
+			validation.InputMessage = rule.InputMessageDescription ?? string.Empty;
+			validation.ShowInputMessage = rule.ShowInputMessage;
+		}
+
+		private static ClosedXML.Excel.XLAllowedValues ToAllowedValues(DataValidationCriteria criteria)
+		{
+			return (ClosedXML.Excel.XLAllowedValues)Enum.Parse(typeof(ClosedXML.Excel.XLAllowedValues), criteria.ToString());
+		}
+
+		/// <summary>A constraint as Excel writes it: dates as serial numbers, times as the fraction of a day, numbers invariantly.</summary>
+		private static string ToConstraint(object value, DataValidationCriteria criteria)
+		{
+			if (value is DateTime)
+			{
+				DateTime date = (DateTime)value;
+				double serial = criteria == DataValidationCriteria.Time ? date.TimeOfDay.TotalDays : date.ToOADate();
+				return serial.ToString(System.Globalization.CultureInfo.InvariantCulture);
+			}
+			return Convert.ToString(value, System.Globalization.CultureInfo.InvariantCulture);
 		}
 
 		private static ClosedXML.Excel.XLCellValue ToCellValue(object value)

@@ -19,7 +19,13 @@ namespace Infragistics.Documents.Excel
 		/// <summary>The row the cell belongs to.</summary>
 		internal WorksheetRow Row { get; set; }
 
-		internal int ColumnIndex { get; set; }
+		public int ColumnIndex { get; internal set; }
+
+		/// <summary>The index of the cell's row.</summary>
+		public int RowIndex
+		{
+			get { return this.Row.Index; }
+		}
 
 		/// <summary>The formula applied to the cell (null for a plain value).</summary>
 		public Formula Formula { get; private set; }

@@ -10,5 +10,7 @@ namespace Infragistics.Documents.Excel
 		// The names the Windows Forms sort options dialog uses for the same two orientations.
 		Rows = ColumnWise,
 		Columns = RowWise,
+		// The usual top to bottom sort.
+		Normal = ColumnWise,
 	}
 }

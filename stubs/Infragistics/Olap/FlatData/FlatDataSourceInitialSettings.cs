@@ -3,5 +3,13 @@ namespace Infragistics.Olap.FlatData
 {
 	public class FlatDataSourceInitialSettings
 	{
+		/// <summary>The hierarchies on the rows, e.g. "[Item].[Nation], [Item].[Date]".</summary>
+		public string Rows { get; set; }
+
+		/// <summary>The hierarchies on the columns.</summary>
+		public string Columns { get; set; }
+
+		/// <summary>The measures shown, e.g. "[Measures].[Budget]".</summary>
+		public string Measures { get; set; }
 	}
 }

@@ -5,5 +5,20 @@ namespace Infragistics.UltraGauge.Resources
 {
 	public class GaugeCollection : Collection<Gauge>
 	{
+		/// <summary>Adds a new linear gauge and returns it.</summary>
+		public LinearGauge AddLinearGauge()
+		{
+			LinearGauge gauge = new LinearGauge();
+			this.Add(gauge);
+			return gauge;
+		}
+
+		/// <summary>Adds a new radial gauge and returns it.</summary>
+		public RadialGauge AddRadialGauge()
+		{
+			RadialGauge gauge = new RadialGauge();
+			this.Add(gauge);
+			return gauge;
+		}
 	}
 }

@@ -4,6 +4,10 @@ namespace Infragistics.UltraGauge.Resources
 	public enum Gradient
 	{
 		None,
-		Vertical
+		Vertical,
+		Horizontal,
+		ForwardDiagonal,
+		BackwardDiagonal,
+		Center
 	}
 }

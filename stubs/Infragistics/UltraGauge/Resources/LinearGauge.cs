@@ -4,5 +4,6 @@ namespace Infragistics.UltraGauge.Resources
 	public class LinearGauge : Gauge
 	{
 		public LinearGaugeScaleCollection Scales { get; } = new LinearGaugeScaleCollection();
+		public LinearOrientation Orientation { get; set; }
 	}
 }

@@ -7,6 +7,7 @@ namespace Infragistics.UltraGauge.Resources
 	{
 		public BrushElementCollection BrushElements { get; } = new BrushElementCollection();
 		public double Extent { get; set; }
+		public BrushElement BrushElement { get; set; }
 		public Font Font { get; set; }
 		public GaugeShadow Shadow { get; } = new GaugeShadow();
 		public LinearTickmarkZPosition ZPosition { get; set; }

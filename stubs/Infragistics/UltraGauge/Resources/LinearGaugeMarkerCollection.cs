@@ -5,5 +5,12 @@ namespace Infragistics.UltraGauge.Resources
 {
 	public class LinearGaugeMarkerCollection : Collection<LinearGaugeMarker>
 	{
+		/// <summary>Adds a new bar marker and returns it.</summary>
+		public LinearGaugeBarMarker AddBarMarker()
+		{
+			LinearGaugeBarMarker marker = new LinearGaugeBarMarker();
+			this.Add(marker);
+			return marker;
+		}
 	}
 }

@@ -13,5 +13,7 @@ namespace Infragistics.UltraGauge.Resources
 		public double EndExtent { get; set; }
 		public double InnerExtent { get; set; }
 		public double OuterExtent { get; set; }
+		/// <summary>The scale's axis (kept as set).</summary>
+		public Axis Axis { get; set; }
 	}
 }

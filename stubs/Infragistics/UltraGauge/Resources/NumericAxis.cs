@@ -3,6 +3,17 @@ namespace Infragistics.UltraGauge.Resources
 {
 	public class NumericAxis : Axis
 	{
+		public NumericAxis()
+		{
+		}
+
+		public NumericAxis(double startValue, double endValue, double tickmarkInterval)
+		{
+			this.StartValue = startValue;
+			this.EndValue = endValue;
+			this.TickmarkInterval = tickmarkInterval;
+		}
+
 		public double StartValue { get; set; }
 		public double EndValue { get; set; }
 		public double TickmarkInterval { get; set; }

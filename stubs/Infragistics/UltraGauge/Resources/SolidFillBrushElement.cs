@@ -5,6 +5,15 @@ namespace Infragistics.UltraGauge.Resources
 {
 	public class SolidFillBrushElement : BrushElement
 	{
+		public SolidFillBrushElement()
+		{
+		}
+
+		public SolidFillBrushElement(Color color)
+		{
+			this.Color = color;
+		}
+
 		public Color Color { get; set; }
 	}
 }

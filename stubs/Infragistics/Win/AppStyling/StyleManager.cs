@@ -9,6 +9,11 @@ namespace Infragistics.Win.AppStyling
         {
         }
 
+        /// <summary>Drops the loaded style library (the stand-in applies none).</summary>
+        public static void Reset()
+        {
+        }
+
         public static void Load(string fileName)
         {
         }

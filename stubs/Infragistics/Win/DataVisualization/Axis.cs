@@ -28,5 +28,10 @@ namespace Infragistics.Win.DataVisualization
         public double MajorStrokeThickness { get; set; }
         public Brush Stroke { get; set; }
         public double StrokeThickness { get; set; }
+
+        /// <summary>Redraws the axis (the stand-in draws no chart).</summary>
+        public void RenderAxis()
+        {
+        }
     }
 }

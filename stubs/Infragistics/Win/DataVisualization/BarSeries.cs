@@ -6,5 +6,7 @@ namespace Infragistics.Win.DataVisualization
         public string ValueMemberPath { get; set; }
         public NumericXAxis XAxis { get; set; }
         public CategoryYAxis YAxis { get; set; }
+        public MarkerType MarkerType { get; set; }
+        public CategoryTransitionInMode TransitionInMode { get; set; }
     }
 }

@@ -39,21 +39,43 @@ namespace Infragistics.Win.DataVisualization
             return true;
         }
 
+        /// <summary>Saves the control's image (as drawn) to a file in the given format.</summary>
+        public void SaveTo(string fileName, System.Drawing.Imaging.ImageFormat format)
+        {
+            using (var bitmap = ToBitmap())
+                bitmap.Save(fileName, format);
+        }
+
+        /// <summary>Saves the control's image (as drawn) to a stream in the given format.</summary>
+        public void SaveTo(System.IO.Stream stream, System.Drawing.Imaging.ImageFormat format)
+        {
+            using (var bitmap = ToBitmap())
+                bitmap.Save(stream, format);
+        }
+
+        private System.Drawing.Bitmap ToBitmap()
+        {
+            var bitmap = new System.Drawing.Bitmap(Math.Max(1, Width), Math.Max(1, Height));
+            DrawToBitmap(bitmap, new System.Drawing.Rectangle(0, 0, bitmap.Width, bitmap.Height));
+            return bitmap;
+        }
+
         public string ErrorMessageText { get; set; }
         public bool ShowText { get; set; }
-        public double WidthToHeightRatio { get; set; }
+        /// <summary>The barcode's width to height ratio (square until set).</summary>
+        public double WidthToHeightRatio { get; set; } = 1;
         public double XDimension { get; set; }
         public BarsFillMode BarsFillMode { get; set; }
 
-        // Kept as a number so that a barcode loads where WPF (PresentationCore) is missing (Mono);
-        // only reading or setting Stretch needs it there.
+        // Kept as a number, also in its type, so that a barcode loads and its Stretch is set where
+        // WPF (PresentationCore) is missing (Mono): VB callers hand WPF's Stretch values to it as numbers.
         private int stretch;
 
-        /// <summary>How the barcode fills its area (WPF's Stretch).</summary>
-        public System.Windows.Media.Stretch Stretch
+        /// <summary>How the barcode fills its area (the value of WPF's Stretch).</summary>
+        public int Stretch
         {
-            get { return (System.Windows.Media.Stretch)stretch; }
-            set { stretch = (int)value; Invalidate(); }
+            get { return stretch; }
+            set { stretch = value; Invalidate(); }
         }
     }
 }

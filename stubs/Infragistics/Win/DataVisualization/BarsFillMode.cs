@@ -5,5 +5,6 @@ namespace Infragistics.Win.DataVisualization
     {
         FillSpace,
         EnsureEqualSize,
+        Default,
     }
 }

@@ -4,5 +4,8 @@ namespace Infragistics.Win.DataVisualization
     public class CrosshairLayer : Series
     {
         public bool IsAxisAnnotationEnabled { get; set; }
+        public bool UseInterpolation { get; set; }
+        public Infragistics.Portable.Components.UI.Visibility HorizontalLineVisibility { get; set; }
+        public Infragistics.Portable.Components.UI.Visibility VerticalLineVisibility { get; set; }
     }
 }

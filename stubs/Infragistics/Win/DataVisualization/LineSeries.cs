@@ -7,6 +7,7 @@ namespace Infragistics.Win.DataVisualization
         public CategoryXAxis XAxis { get; set; }
         public NumericYAxis YAxis { get; set; }
         public MarkerType MarkerType { get; set; }
+        public CategoryTransitionInMode TransitionInMode { get; set; }
         public UnknownValuePlotting UnknownValuePlotting { get; set; }
         public TrendLineType TrendLineType { get; set; }
 

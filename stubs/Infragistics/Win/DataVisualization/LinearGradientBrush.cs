@@ -20,6 +20,15 @@ namespace Infragistics.Win.DataVisualization
                 GradientStops.Add(colors[i], offsets[i]);
         }
 
+        /// <summary>A brush blending startColor at startPoint into endColor at endPoint.</summary>
+        public LinearGradientBrush(System.Drawing.Color startColor, System.Drawing.Color endColor, Point startPoint, Point endPoint)
+        {
+            StartPoint = startPoint;
+            EndPoint = endPoint;
+            GradientStops.Add(startColor, 0);
+            GradientStops.Add(endColor, 1);
+        }
+
         public GradientStopCollection GradientStops { get; set; } = new GradientStopCollection();
 
         /// <summary>Where the gradient starts, relative to the area filled (0 to 1).</summary>

@@ -13,6 +13,12 @@ namespace Infragistics.Win.DataVisualization
         public string Title { get; set; }
         public bool IsTransitionInEnabled { get; set; }
 
+        /// <summary>Milliseconds a change of the values takes to animate.</summary>
+        public int TransitionDuration { get; set; }
+
+        /// <summary>Milliseconds the entry animation takes.</summary>
+        public int TransitionInDuration { get; set; }
+
         /// <summary>Asks the series to draw its data again (the stand-in draws nothing).</summary>
         public void RenderSeries(bool animate)
         {

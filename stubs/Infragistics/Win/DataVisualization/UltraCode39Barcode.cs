@@ -1,7 +1,7 @@
 // Stand-in for the vendor control library (not its code): the Code 39 barcode control.
 namespace Infragistics.Win.DataVisualization
 {
-    public class UltraCode39Barcode : BarcodeBase
+    public class UltraCode39Barcode : GridBarcodeBase
     {
         /// <summary>Extended Code 39 encodes every ASCII character.</summary>
         public bool Extended { get; set; }

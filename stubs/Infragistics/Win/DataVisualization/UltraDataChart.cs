@@ -15,6 +15,9 @@ namespace Infragistics.Win.DataVisualization
         public Rectangle PreviewRect { get; set; }
         public double TitleFontSize { get; set; }
 
+        /// <summary>How long, in milliseconds, a series takes to show or drop its highlight.</summary>
+        public int HighlightingTransitionDuration { get; set; }
+
         public void BeginInit()
         {
         }
@@ -55,6 +58,11 @@ namespace Infragistics.Win.DataVisualization
         public InteractionState DefaultInteraction { get; set; }
         public ModifierKeys DragModifier { get; set; }
         public ModifierKeys PanModifier { get; set; }
+
+        /// <summary>Lets the axes work out their ranges afresh (the stand-in keeps no computed ranges, so there is nothing to drop).</summary>
+        public void ResetAxes()
+        {
+        }
 
         /// <summary>Shows the whole plot again.</summary>
         public void ResetZoom()

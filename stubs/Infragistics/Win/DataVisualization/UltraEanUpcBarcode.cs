@@ -3,7 +3,7 @@ using Infragistics.Controls.Barcodes;
 
 namespace Infragistics.Win.DataVisualization
 {
-    public class UltraEanUpcBarcode : BarcodeBase
+    public class UltraEanUpcBarcode : GridBarcodeBase
     {
         public EanUpcCodeType CodeType { get; set; }
     }

@@ -3,7 +3,7 @@ using Infragistics.Controls.Barcodes;
 
 namespace Infragistics.Win.DataVisualization
 {
-    public class UltraGs1DataBarBarcode : BarcodeBase
+    public class UltraGs1DataBarBarcode : GridBarcodeBase
     {
         public GS1CodeType CodeType { get; set; }
     }

@@ -3,7 +3,7 @@ using System.Windows.Forms;
 
 namespace Infragistics.Win.DataVisualization
 {
-    public class UltraLegend : Control
+    public class UltraLegend : LegendBase
     {
     }
 }

@@ -3,7 +3,7 @@ using Infragistics.Controls.Barcodes;
 
 namespace Infragistics.Win.DataVisualization
 {
-    public class UltraPdf417Barcode : BarcodeBase
+    public class UltraPdf417Barcode : GridBarcodeBase
     {
         public bool UseMinimumErrorCorrectionLevel { get; set; }
         public Pdf417ErrorCorrectionLevel ErrorCorrectionLevel { get; set; }

@@ -22,6 +22,8 @@ namespace Infragistics.Win.DataVisualization
         public double RadiusFactor { get; set; }
         public LabelsPosition LabelsPosition { get; set; }
         public double LabelExtent { get; set; }
+        public double LeaderLineMargin { get; set; }
+        public LeaderLineType LeaderLineType { get; set; }
 
         /// <summary>Raised for each slice label before it is shown.</summary>
         public event EventHandler<FormatLabelEventArgs> FormatLabel;

@@ -5,5 +5,19 @@ namespace Infragistics.Win.FormattedLinkLabel
 {
 	public class LinkClickedEventArgs : EventArgs
 	{
+		public LinkClickedEventArgs()
+		{
+		}
+
+		public LinkClickedEventArgs(string linkRef)
+		{
+			this.LinkRef = linkRef;
+		}
+
+		/// <summary>The link's target.</summary>
+		public string LinkRef { get; private set; }
+
+		/// <summary>Whether the link is opened after the handlers ran (kept as set; the stand-in opens nothing).</summary>
+		public bool OpenLink { get; set; } = true;
 	}
 }

@@ -13,5 +13,11 @@ namespace Infragistics.Win.Misc
 
 		public UltraDesktopAlertWindowInfo WindowInfo { get; private set; }
 		public DesktopAlertLinkType LinkType { get; private set; }
+
+		/// <summary>The link label's arguments (whether the link is opened).</summary>
+		public Infragistics.Win.FormattedLinkLabel.LinkClickedEventArgs LinkClickedArgs { get; set; }
+
+		/// <summary>Whether the window closes after the click.</summary>
+		public bool CloseWindow { get; set; } = true;
 	}
 }

@@ -5,5 +5,12 @@ namespace Infragistics.Win.Misc
 {
 	public class DesktopAlertVisibleButtonsCollection : Collection<UltraDesktopAlertButton>
 	{
+		/// <summary>Makes the collection hold all of the alert's buttons.</summary>
+		public void InitializeFrom(UltraDesktopAlert desktopAlert)
+		{
+			this.Clear();
+			foreach (UltraDesktopAlertButton button in desktopAlert.AlertButtons)
+				this.Add(button);
+		}
 	}
 }

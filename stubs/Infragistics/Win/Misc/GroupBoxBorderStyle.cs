@@ -10,5 +10,7 @@ namespace Infragistics.Win.Misc
 		Alternate,
 		Rectangle,
 		Flat,
+		RoundedSoftFlat,
+		RoundedSoft,
 	}
 }

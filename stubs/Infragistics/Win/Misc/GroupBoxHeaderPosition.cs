@@ -11,6 +11,7 @@ namespace Infragistics.Win.Misc
 		Right,
 		BottomInsideBorder,
 		BottomOnBorder,
-		BottomOutsideBorder
+		BottomOutsideBorder,
+		TopInBorder
 	}
 }

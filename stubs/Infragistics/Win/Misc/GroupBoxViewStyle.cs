@@ -8,6 +8,8 @@ namespace Infragistics.Win.Misc
 		Office2003,
 		Office2007,
 		OneNote,
-		Office2010
+		Office2010,
+		Window,
+		Office2000
 	}
 }

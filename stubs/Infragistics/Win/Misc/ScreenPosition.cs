@@ -5,5 +5,9 @@ namespace Infragistics.Win.Misc
 	{
 		Default,
 		Manual,
+		TopLeft,
+		TopRight,
+		BottomLeft,
+		BottomRight,
 	}
 }

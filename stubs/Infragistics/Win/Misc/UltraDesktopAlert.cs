@@ -59,6 +59,33 @@ namespace Infragistics.Win.Misc
 		}
 
 		public Size ImageSize { get; set; }
+		public DesktopAlertStyle Style { get; set; }
+		public Color MainImageAreaBorderColor { get; set; }
+		public AnimationSpeed AnimationSpeed { get; set; }
+		public MultipleWindowDisplayStyle MultipleWindowDisplayStyle { get; set; }
+		public DefaultableBoolean AllowMove { get; set; }
+
+		private Appearance captionAreaAppearance;
+		private Appearance textAppearance;
+		private Appearance footerTextAppearance;
+
+		public Appearance CaptionAreaAppearance
+		{
+			get { return this.captionAreaAppearance ?? (this.captionAreaAppearance = new Appearance()); }
+			set { this.captionAreaAppearance = value; }
+		}
+
+		public Appearance TextAppearance
+		{
+			get { return this.textAppearance ?? (this.textAppearance = new Appearance()); }
+			set { this.textAppearance = value; }
+		}
+
+		public Appearance FooterTextAppearance
+		{
+			get { return this.footerTextAppearance ?? (this.footerTextAppearance = new Appearance()); }
+			set { this.footerTextAppearance = value; }
+		}
 		public Size ButtonImageSize { get; set; }
 		public AnimationStyle AnimationStyleShow { get; set; }
 		public AnimationStyle AnimationStyleAutoClose { get; set; }
@@ -92,9 +119,16 @@ namespace Infragistics.Win.Misc
 		{
 			if (!this.IsOpen(windowInfo))
 				return;
+			this.OnDesktopAlertClosing(new DesktopAlertClosingEventArgs(windowInfo));
+		}
+
+		/// <summary>A window closing (in code, by its close button or by itself); it stays open when a handler cancels.</summary>
+		protected virtual void OnDesktopAlertClosing(DesktopAlertClosingEventArgs e)
+		{
 			if (this.DesktopAlertClosing != null)
-				this.DesktopAlertClosing(this, new DesktopAlertClosingEventArgs(windowInfo));
-			this.openWindows.Remove(windowInfo);
+				this.DesktopAlertClosing(this, e);
+			if (!e.Cancel)
+				this.openWindows.Remove(e.WindowInfo);
 		}
 
 		/// <summary>A click on a window's caption or text link.</summary>

@@ -8,6 +8,8 @@ namespace Infragistics.Win.Misc
 	{
 		public string Caption { get; set; }
 		public string Text { get; set; }
+		public string FooterText { get; set; }
+		public Image Image { get; set; }
 		public string Key { get; set; }
 		public object Data { get; set; }
 		public ScreenPosition ScreenPosition { get; set; }

@@ -10,6 +10,8 @@ namespace Infragistics.Win.Misc
 		{
 			this.Caption = showInfo.Caption;
 			this.Text = showInfo.Text;
+			this.FooterText = showInfo.FooterText;
+			this.Image = showInfo.Image;
 			this.Key = showInfo.Key;
 			this.Data = showInfo.Data;
 			this.Bounds = bounds;
@@ -18,6 +20,8 @@ namespace Infragistics.Win.Misc
 
 		public string Caption { get; private set; }
 		public string Text { get; private set; }
+		public string FooterText { get; private set; }
+		public Image Image { get; private set; }
 		public string Key { get; private set; }
 		public object Data { get; private set; }
 		public Rectangle Bounds { get; private set; }

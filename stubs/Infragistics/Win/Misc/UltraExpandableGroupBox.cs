@@ -22,7 +22,7 @@ namespace Infragistics.Win.Misc
 
 		private bool expanded = true;
 
-		/// <summary>Whether the box shows its content; a change raises ExpandedStateChanged (the stand-in does not resize).</summary>
+		/// <summary>Whether the box shows its content; a change raises ExpandedStateChanged. A change after initialization shrinks the box to its header or grows it back.</summary>
 		public bool Expanded
 		{
 			get { return this.expanded; }
@@ -31,6 +31,7 @@ namespace Infragistics.Win.Misc
 				if (this.expanded == value)
 					return;
 				this.expanded = value;
+				this.ResizeToExpandedState();
 				if (this.ExpandedStateChanged != null)
 					this.ExpandedStateChanged(this, EventArgs.Empty);
 			}
@@ -46,12 +47,65 @@ namespace Infragistics.Win.Misc
 			this.PerformLayout();
 		}
 
+		private bool initializing;
+
 		public void BeginInit()
 		{
+			this.initializing = true;
 		}
 
 		public void EndInit()
 		{
+			this.initializing = false;
+			if (!this.expanded)
+				this.ResizeToExpandedState();
+		}
+
+		public Appearance Appearance { get; set; } = new Appearance();
+		public Appearance HeaderAppearance { get; set; } = new Appearance();
+		public GroupBoxCaptionAlignment CaptionAlignment { get; set; }
+		public GroupBoxExpansionIndicator ExpansionIndicator { get; set; }
+		public DefaultableBoolean UseHotTracking { get; set; }
+
+		/// <summary>The panel that holds the box's controls (the one the designer added).</summary>
+		public UltraExpandableGroupBoxPanel Panel
+		{
+			get
+			{
+				foreach (Control c in this.Controls)
+					if (c is UltraExpandableGroupBoxPanel)
+						return (UltraExpandableGroupBoxPanel)c;
+				return null;
+			}
+		}
+
+		/// <summary>Height of the collapsed box: its caption line.</summary>
+		private int HeaderHeight
+		{
+			get { return this.Font.Height + 8; }
+		}
+
+		private int heightBeforeCollapse;
+
+		private void ResizeToExpandedState()
+		{
+			if (this.initializing)
+				return;
+			if (!this.expanded)
+			{
+				this.heightBeforeCollapse = this.Height;
+				this.Height = this.HeaderHeight;
+			}
+			else
+				this.Height = this.ExpandedSize.Height > 0 ? this.ExpandedSize.Height : Math.Max(this.heightBeforeCollapse, this.HeaderHeight);
+		}
+
+		/// <summary>A click on the header toggles the box when HeaderClickAction asks for it.</summary>
+		protected override void OnMouseClick(MouseEventArgs e)
+		{
+			base.OnMouseClick(e);
+			if ((this.HeaderClickAction == GroupBoxHeaderClickAction.ToggleExpansion || this.HeaderClickAction == GroupBoxHeaderClickAction.Toggle) && e.Y < this.HeaderHeight)
+				this.Expanded = !this.expanded;
 		}
 	}
 }

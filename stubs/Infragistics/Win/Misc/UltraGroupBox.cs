@@ -9,6 +9,7 @@ namespace Infragistics.Win.Misc
 		public GroupBoxHeaderPosition HeaderPosition { get; set; }
 		public new GroupBoxBorderStyle BorderStyle { get; set; }
 		public Appearance HeaderAppearance { get; set; }
+		public Appearance ContentAreaAppearance { get; set; } = new Appearance();
 		public Appearance Appearance { get; set; } = new Appearance();
 		public GroupBoxViewStyle ViewStyle { get; set; }
 		public GroupBoxCaptionAlignment CaptionAlignment { get; set; }
@@ -16,5 +17,7 @@ namespace Infragistics.Win.Misc
 
 		public void BeginInit() { }
 		public void EndInit() { }
+		public bool UseMnemonic { get; set; } = true;
+		public bool UseAppStyling { get; set; } = true;
 	}
 }

@@ -6,6 +6,7 @@ namespace Infragistics.Win.Printing
 {
 	public class UltraPrintPreviewDialog : System.Windows.Forms.PrintPreviewDialog
 	{
+		public PrintPreviewSettings PreviewSettings { get; } = new PrintPreviewSettings();
 		public UltraPrintPreviewDialog()
 		{
 		}

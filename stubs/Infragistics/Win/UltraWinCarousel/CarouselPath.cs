@@ -16,8 +16,31 @@ namespace Infragistics.Win.UltraWinCarousel
 		public CarouselPath(string name, PointF[] points, byte[] types)
 		{
 			this.Name = name;
-			this.Points = points;
-			this.Types = types;
+			this.pathData.Points = points;
+			this.pathData.Types = types;
+		}
+
+		private readonly System.Drawing.Drawing2D.PathData pathData = new System.Drawing.Drawing2D.PathData { Points = new PointF[0], Types = new byte[0] };
+
+		/// <summary>The path's points and their types (as in a GraphicsPath), which the designer sets.</summary>
+		public System.Drawing.Drawing2D.PathData PathData
+		{
+			get { return this.pathData; }
+		}
+
+		/// <summary>The space kept free around the path.</summary>
+		public System.Windows.Forms.Padding PathMargin { get; set; }
+
+		/// <summary>Removes the scaling stops set on the path.</summary>
+		public void ResetScalingStops()
+		{
+			this.scalingStops.Clear();
+		}
+
+		/// <summary>Removes the opacity stops set on the path.</summary>
+		public void ResetOpacityStops()
+		{
+			this.opacityStops.Clear();
 		}
 
 		public string Name { get; set; }
@@ -25,8 +48,15 @@ namespace Infragistics.Win.UltraWinCarousel
 		/// <summary>How many items the path shows at once.</summary>
 		public int ItemSlots { get; set; }
 
-		internal PointF[] Points { get; private set; } = new PointF[0];
-		internal byte[] Types { get; private set; } = new byte[0];
+		internal PointF[] Points
+		{
+			get { return this.pathData.Points ?? new PointF[0]; }
+		}
+
+		internal byte[] Types
+		{
+			get { return this.pathData.Types ?? new byte[0]; }
+		}
 
 		public PathOpacityStopsCollection OpacityStops
 		{

@@ -5,5 +5,12 @@ namespace Infragistics.Win.UltraWinCarousel
 {
 	public class PathOpacityStopsCollection : Collection<PathOpacityStop>
 	{
+		/// <summary>Adds a stop at the percentage (0..1) along the path.</summary>
+		public PathOpacityStop Add(float percentage, float opacity)
+		{
+			PathOpacityStop stop = new PathOpacityStop { Percentage = percentage, Opacity = opacity };
+			this.Add(stop);
+			return stop;
+		}
 	}
 }

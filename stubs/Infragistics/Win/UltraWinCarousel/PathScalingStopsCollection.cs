@@ -5,5 +5,12 @@ namespace Infragistics.Win.UltraWinCarousel
 {
 	public class PathScalingStopsCollection : Collection<PathScalingStop>
 	{
+		/// <summary>Adds a stop at the percentage (0..1) along the path.</summary>
+		public PathScalingStop Add(float percentage, float scaling)
+		{
+			PathScalingStop stop = new PathScalingStop { Percentage = percentage, Scaling = scaling };
+			this.Add(stop);
+			return stop;
+		}
 	}
 }

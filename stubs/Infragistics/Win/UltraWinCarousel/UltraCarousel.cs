@@ -28,6 +28,9 @@ namespace Infragistics.Win.UltraWinCarousel
 
 		public CarouselScrollButtonTypes ScrollButtons { get; set; }
 		public bool InvertScrolling { get; set; }
+		/// <summary>How thick the path is drawn.</summary>
+		public int PathThickness { get; set; }
+		public SelectionType SelectionType { get; set; }
 		public Orientation ScrollingOrientation { get; set; }
 
 		public void BeginInit()

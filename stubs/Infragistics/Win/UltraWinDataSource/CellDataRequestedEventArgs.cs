@@ -5,6 +5,7 @@ namespace Infragistics.Win.UltraWinDataSource
 {
 	public class CellDataRequestedEventArgs : EventArgs
 	{
+		public bool CacheData { get; set; } = true;
 		public CellDataRequestedEventArgs(UltraDataRow row, UltraDataColumn column)
 		{
 			this.Row = row;

@@ -16,6 +16,21 @@ namespace Infragistics.Win.UltraWinDataSource
 			this.childBands = new UltraDataBandsCollection(this);
 		}
 
+		/// <summary>A band the designer writes; it joins a data source through its parent's ChildBands.AddRange.</summary>
+		public UltraDataBand(string key)
+			: this(null, null, key)
+		{
+		}
+
+		/// <summary>Joins the band (and its child bands) to the data source under the parent band.</summary>
+		internal void Attach(UltraDataSource dataSource, UltraDataBand parentBand)
+		{
+			this.DataSource = dataSource;
+			this.ParentBand = parentBand;
+			foreach (UltraDataBand child in this.childBands)
+				child.Attach(dataSource, this);
+		}
+
 		public string Key { get; set; }
 
 		public UltraDataColumnsCollection Columns

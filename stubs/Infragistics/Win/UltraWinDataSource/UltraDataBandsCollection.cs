@@ -42,6 +42,16 @@ namespace Infragistics.Win.UltraWinDataSource
 			return band;
 		}
 
+		/// <summary>Adds the bands the designer writes as child bands of the owner.</summary>
+		public void AddRange(object[] bands)
+		{
+			foreach (UltraDataBand band in bands)
+			{
+				band.Attach(this.owner.DataSource, this.owner);
+				this.bands.Add(band);
+			}
+		}
+
 		public IEnumerator<UltraDataBand> GetEnumerator()
 		{
 			return this.bands.GetEnumerator();

@@ -5,6 +5,7 @@ namespace Infragistics.Win.UltraWinDataSource
 {
 	public class UltraDataColumn
 	{
+		public DefaultableBoolean ReadOnly { get; set; }
 		internal UltraDataColumn(UltraDataBand band, string key, Type dataType)
 		{
 			this.Band = band;

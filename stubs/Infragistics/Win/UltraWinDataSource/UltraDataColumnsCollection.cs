@@ -58,6 +58,11 @@ namespace Infragistics.Win.UltraWinDataSource
 			}
 		}
 
+		public void Clear()
+		{
+			this.columns.Clear();
+		}
+
 		public void RemoveAt(int index)
 		{
 			this.columns.RemoveAt(index);

@@ -21,6 +21,14 @@ namespace Infragistics.Win.UltraWinDataSource
 				this.values[(string)columnKeysAndValues[i]] = columnKeysAndValues[i + 1];
 		}
 
+		/// <summary>Like UltraDataRow(columnKeysAndValues), with the rows of child bands: each child band's key followed by its rows.</summary>
+		public UltraDataRow(object[] columnKeysAndValues, object[] childBandKeysAndRows)
+			: this(columnKeysAndValues)
+		{
+			for (int i = 0; i + 1 < childBandKeysAndRows.Length; i += 2)
+				this.childRows[(string)childBandKeysAndRows[i]] = (UltraDataRowsCollection)childBandKeysAndRows[i + 1];
+		}
+
 		public UltraDataRowsCollection ParentCollection { get; internal set; }
 
 		public UltraDataBand Band
@@ -60,11 +68,18 @@ namespace Infragistics.Win.UltraWinDataSource
 			this[this.Band.Columns[columnIndex]] = value;
 		}
 
+		public void SetCellValue(UltraDataColumn column, object value)
+		{
+			this[column] = value;
+		}
+
 		/// <summary>The rows of the given child band under this row.</summary>
 		public UltraDataRowsCollection GetChildRows(string childBandKey)
 		{
 			UltraDataRowsCollection rows;
-			if (!this.childRows.TryGetValue(childBandKey, out rows))
+			if (this.childRows.TryGetValue(childBandKey, out rows) && rows.Band == null)
+				rows.Attach(this.Band.ChildBands[childBandKey], this);
+			if (rows == null)
 			{
 				rows = new UltraDataRowsCollection(this.Band.ChildBands[childBandKey], this);
 				this.childRows.Add(childBandKey, rows);

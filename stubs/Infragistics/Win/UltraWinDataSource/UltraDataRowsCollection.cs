@@ -17,6 +17,28 @@ namespace Infragistics.Win.UltraWinDataSource
 			this.ParentRow = parentRow;
 		}
 
+		/// <summary>Rows the designer writes for a child band of a row; they join the band when the row is first asked for them.</summary>
+		public UltraDataRowsCollection(UltraDataRow[] rows)
+		{
+			foreach (UltraDataRow row in rows)
+			{
+				row.ParentCollection = this;
+				this.rows.Add(row);
+			}
+		}
+
+		/// <summary>Like UltraDataRowsCollection(rows); the designer's second argument (no data of the stand-in's) is not used.</summary>
+		public UltraDataRowsCollection(UltraDataRow[] rows, object data)
+			: this(rows)
+		{
+		}
+
+		internal void Attach(UltraDataBand band, UltraDataRow parentRow)
+		{
+			this.Band = band;
+			this.ParentRow = parentRow;
+		}
+
 		public UltraDataBand Band { get; private set; }
 
 		public UltraDataRow ParentRow { get; private set; }
@@ -29,6 +51,18 @@ namespace Infragistics.Win.UltraWinDataSource
 		public UltraDataRow this[int index]
 		{
 			get { return this.rows[index]; }
+		}
+
+		/// <summary>Values given through CellDataRequested are not kept here, so there is nothing to drop.</summary>
+		public void ResetCachedValues()
+		{
+		}
+
+		/// <summary>Tells the bound lists that the rows changed as a whole (a reset).</summary>
+		public void NotifyListReset()
+		{
+			if (this.listChanged != null)
+				this.listChanged(this, new ListChangedEventArgs(ListChangedType.Reset, -1));
 		}
 
 		public void SetCount(int count)

@@ -6,6 +6,9 @@ namespace Infragistics.Win.UltraWinDataSource
 {
 	public class UltraDataSource : Component, IListSource, ISupportInitialize
 	{
+		public bool AllowAdd { get; set; } = true;
+		public bool AllowDelete { get; set; } = true;
+		public bool ReadOnly { get; set; }
 		private readonly UltraDataBand band;
 
 		public UltraDataSource()

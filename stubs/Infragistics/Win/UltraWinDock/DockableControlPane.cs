@@ -23,6 +23,7 @@ namespace Infragistics.Win.UltraWinDock
 		public Control Control { get; set; }
 		public Rectangle OriginalControlBounds { get; set; }
 		public Size FlyoutSize { get; set; }
+		public Icon MdiChildIcon { get; set; }
 
 		/// <summary>The window holding the pane's control.</summary>
 		public DockableWindow DockableWindow

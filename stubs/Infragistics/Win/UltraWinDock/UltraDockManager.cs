@@ -57,6 +57,7 @@ namespace Infragistics.Win.UltraWinDock
 		}
 
 		public Control HostControl { get; set; }
+		public Color ImageTransparentColor { get; set; }
 		public ImageList ImageList { get; set; }
 
 		public DockableGroupSettings DefaultGroupSettings

@@ -8,5 +8,8 @@ namespace Infragistics.Win.UltraWinEditors
 		/// <summary>Milliseconds between repeated spins while an arrow is held down.</summary>
 		public int Interval { get; set; }
 		public Orientation Orientation { get; set; }
+		public bool AccelerationEnabled { get; set; }
+		public int AccelerationThreshold { get; set; }
+		public SpinButtonTypes SpinButtonType { get; set; }
 	}
 }

@@ -1,15 +1,16 @@
-// Stand-in for the vendor control library (not its code): what moved a track bar's value.
+// Stand-in for the vendor control library (not its code): what moved a track bar's value. The first five keep the numbers 141's VB sample compares with (its C# twin names them: the increment and decrement buttons are 0 and 1, a click on the track is 4).
 namespace Infragistics.Win.UltraWinEditors
 {
 	public enum TrackBarActionSource
 	{
-		Code,
-		Keyboard,
-		MouseClick,
-		MouseDrag,
 		IncrementButton,
 		DecrementButton,
 		MinButton,
-		MaxButton
+		MaxButton,
+		MouseClickOnTrack,
+		MouseDrag,
+		Keyboard,
+		Code,
+		MouseClick = MouseClickOnTrack
 	}
 }

@@ -6,5 +6,6 @@ namespace Infragistics.Win.UltraWinEditors
         Default,
         WindowsXP,
         Slider,
+        VS2012,
     }
 }

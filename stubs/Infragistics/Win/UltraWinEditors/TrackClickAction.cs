@@ -7,6 +7,9 @@ namespace Infragistics.Win.UltraWinEditors
 		None,
 		SmallChange,
 		LargeChange,
-		SnapToMouse
+		SnapToMouse,
+		JumpTo,
+		MoveToMousePosition,
+		MoveToPosition
 	}
 }

@@ -6,6 +6,8 @@ namespace Infragistics.Win.UltraWinEditors
 {
     public class UltraCheckEditor : CheckBox, ISupportInitialize
     {
+        public Infragistics.Win.Appearance CheckedAppearance { get; set; } = new Infragistics.Win.Appearance();
+        public Infragistics.Win.IUIElementDrawFilter DrawFilter { get; set; }
         public UIElementBorderStyle BorderStyle { get; set; }
         public event CancelEventHandler BeforeCheckStateChanged;
 
@@ -39,6 +41,16 @@ namespace Infragistics.Win.UltraWinEditors
         public bool UseAppStyling { get; set; } = true;
         public System.Drawing.Color BackColorInternal { get; set; }
         public bool UseMnemonics { get; set; } = true;
+
+        /// <summary>Raised when the check state changes.</summary>
+        public event System.EventHandler CheckedValueChanged;
+
+        protected override void OnCheckStateChanged(System.EventArgs e)
+        {
+            base.OnCheckStateChanged(e);
+            if (this.CheckedValueChanged != null)
+                this.CheckedValueChanged(this, e);
+        }
 
         public void BeginInit() { }
         public void EndInit() { }

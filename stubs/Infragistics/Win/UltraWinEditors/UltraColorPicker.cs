@@ -8,6 +8,8 @@ namespace Infragistics.Win.UltraWinEditors
 {
     public class UltraColorPicker : Control, ISupportInitialize
     {
+        public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
+        public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
         public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
         private object value;
 

@@ -12,7 +12,13 @@ namespace Infragistics.Win.UltraWinEditors
 	/// </summary>
 	public class UltraComboEditor : ComboBox, ISupportInitialize
 	{
+		public TextRenderingMode TextRenderingMode { get; set; }
 		private readonly ValueListItemsCollection items = new ValueListItemsCollection();
+
+		public UltraComboEditor()
+		{
+			this.items.ValueListProvider = () => this.ValueList;
+		}
 		private int selectedIndex = -1;
 		private object dataSource;
 		private bool syncing;
@@ -31,6 +37,11 @@ namespace Infragistics.Win.UltraWinEditors
 			get { return this.buttonsLeft; }
 		}
 
+		/// <summary>The buttons shown right of the text.</summary>
+		public EditorButtonsCollection ButtonsRight { get; } = new EditorButtonsCollection();
+
+		public bool AlwaysInEditMode { get; set; }
+
 		public new ValueListItemsCollection Items
 		{
 			get { return this.items; }
@@ -38,7 +49,29 @@ namespace Infragistics.Win.UltraWinEditors
 
 		private BindableValueList valueList;
 
-		public EditorCheckedListSettings CheckedListSettings { get; } = new EditorCheckedListSettings();
+		private CheckedListSettings checkedListSettings;
+
+		/// <summary>The list's check box settings; a change of one raises PropertyChanged (CheckedListSettings, triggered by the setting).</summary>
+		public CheckedListSettings CheckedListSettings
+		{
+			get
+			{
+				if (this.checkedListSettings == null)
+				{
+					this.checkedListSettings = new CheckedListSettings();
+					this.checkedListSettings.Changed = id => this.OnPropertyChanged(new Infragistics.Win.PropertyChangedEventArgs(new Infragistics.Shared.PropChangeInfo(this, PropertyID.CheckedListSettings, new Infragistics.Shared.PropChangeInfo(this.checkedListSettings, id))));
+				}
+				return this.checkedListSettings;
+			}
+		}
+
+		public event EventHandler<Infragistics.Win.PropertyChangedEventArgs> PropertyChanged;
+
+		protected virtual void OnPropertyChanged(Infragistics.Win.PropertyChangedEventArgs e)
+		{
+			if (this.PropertyChanged != null)
+				this.PropertyChanged(this, e);
+		}
 
 		/// <summary>The list over the editor's items; a change of an item's check state raises its CheckStateChanged, then ValueChanged and SelectionChanged.</summary>
 		public BindableValueList ValueList
@@ -92,7 +125,39 @@ namespace Infragistics.Win.UltraWinEditors
 		/// <summary>Named appearances the items can refer to.</summary>
 		public AppearancesCollection Appearances { get; } = new AppearancesCollection();
 
+		private Appearance appearance;
+
+		/// <summary>The editor's appearance, made on first use.</summary>
+		public Appearance Appearance
+		{
+			get { return this.appearance ?? (this.appearance = new Appearance()); }
+			set { this.appearance = value; }
+		}
+
+		public DefaultableBoolean UseOsThemes { get; set; }
+		public UIElementButtonStyle ButtonStyle { get; set; }
+		public UIElementBorderStyle BorderStyle { get; set; }
+		public DropDownResizeHandleStyle DropDownResizeHandleStyle { get; set; }
+
+		private Appearance buttonAppearance;
+
+		/// <summary>The drop-down button's appearance, made on first use.</summary>
+		public Appearance ButtonAppearance
+		{
+			get { return this.buttonAppearance ?? (this.buttonAppearance = new Appearance()); }
+			set { this.buttonAppearance = value; }
+		}
+
 		public new Infragistics.Win.AutoCompleteMode AutoCompleteMode { get; set; }
+
+		/// <summary>The appearance of the list's items, made on first use.</summary>
+		public Appearance ItemAppearance
+		{
+			get { return this.itemAppearance ?? (this.itemAppearance = new Appearance()); }
+			set { this.itemAppearance = value; }
+		}
+
+		private Appearance itemAppearance;
 		public Infragistics.Win.AutoSuggestFilterMode AutoSuggestFilterMode { get; set; }
 
 		public ButtonDisplayStyle DropDownButtonDisplayStyle { get; set; }
@@ -184,15 +249,36 @@ namespace Infragistics.Win.UltraWinEditors
 			{
 				this.dataSource = value;
 				this.items.Clear();
-				if (value is IEnumerable)
-					foreach (object element in (IEnumerable)value)
+				// A list source (such as an UltraDataSource) gives its list; a typed list names its items' fields.
+				IEnumerable list = value is IListSource ? ((IListSource)value).GetList() : value as IEnumerable;
+				PropertyDescriptorCollection fields = list is ITypedList ? ((ITypedList)list).GetItemProperties(null) : null;
+				if (list != null)
+					foreach (object element in list)
 					{
-						object text = Member(element, this.DisplayMember);
-						this.items.Add(Member(element, this.ValueMember), text == null ? string.Empty : text.ToString());
+						object text = Member(element, this.DisplayMember, fields);
+						this.items.Add(Member(element, this.ValueMember, fields), text == null ? string.Empty : text.ToString());
 					}
 				this.Select(-1);
 			}
 		}
+
+		/// <summary>A display member set after the data source makes the items again from the list.</summary>
+		protected override void OnDisplayMemberChanged(EventArgs e)
+		{
+			base.OnDisplayMemberChanged(e);
+			if (this.dataSource != null)
+				this.DataSource = this.dataSource;
+		}
+
+		/// <summary>The element's field of the name, looked up in the typed list's fields when given.</summary>
+		private static object Member(object element, string name, PropertyDescriptorCollection fields)
+		{
+			PropertyDescriptor field = fields == null || element == null || string.IsNullOrEmpty(name) ? null : fields.Find(name, true);
+			return field != null ? field.GetValue(element) : Member(element, name);
+		}
+
+		/// <summary>The member of the data source that is bound (the stand-in keeps it).</summary>
+		public string DataMember { get; set; }
 
 		/// <summary>The element's field of the name, or the element itself when no name is given.</summary>
 		private static object Member(object element, string name)
@@ -271,8 +357,11 @@ namespace Infragistics.Win.UltraWinEditors
 		{
 		}
 
+		/// <summary>A data source that was still empty when the designer gave it (its rows added after) lists its items now.</summary>
 		public void EndInit()
 		{
+			if (this.dataSource != null && this.items.Count == 0)
+				this.DataSource = this.dataSource;
 		}
 	}
 }

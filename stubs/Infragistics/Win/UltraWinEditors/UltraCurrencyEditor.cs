@@ -6,6 +6,8 @@ namespace Infragistics.Win.UltraWinEditors
 {
 	public class UltraCurrencyEditor : TextBox, ISupportInitialize
 	{
+		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
+		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 		public DefaultableBoolean UseOsThemes { get; set; }
 		public UIElementButtonStyle ButtonStyle { get; set; }
@@ -18,6 +20,7 @@ namespace Infragistics.Win.UltraWinEditors
 		public Infragistics.Win.UltraWinMaskedEdit.MaskMode MaskDisplayMode { get; set; }
 		public decimal MinValue { get; set; }
 		public decimal MaxValue { get; set; }
+		public Appearance Appearance { get; set; } = new Appearance();
 		private decimal value;
 
 		/// <summary>The amount (a change raises ValueChanged); it shows as the text in the FormatString's format.</summary>

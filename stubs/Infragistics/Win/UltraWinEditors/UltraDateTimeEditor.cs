@@ -8,6 +8,8 @@ namespace Infragistics.Win.UltraWinEditors
 	/// <summary>Value is the picker's date (a date-time, kept within MinDate..MaxDate); setting a new one raises ValueChanged.</summary>
 	public class UltraDateTimeEditor : DateTimePicker, ISupportInitialize
 	{
+		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
+		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public new object Value
 		{
 			get { return base.Value; }
@@ -29,6 +31,7 @@ namespace Infragistics.Win.UltraWinEditors
 		public ButtonDisplayStyle SpinButtonDisplayStyle { get; set; }
 		public ButtonAlignment SpinButtonAlignment { get; set; }
 		public bool SpinWrap { get; set; }
+		public Infragistics.Win.DropDownStyle DropDownStyle { get; set; }
 		public DateTimeIncrement SpinIncrement { get; set; }
 		public string MaskInput { get; set; }
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }

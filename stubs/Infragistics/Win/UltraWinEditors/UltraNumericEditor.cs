@@ -8,6 +8,8 @@ namespace Infragistics.Win.UltraWinEditors
 	/// <summary>Value, MinValue and MaxValue are the up-down's value and limits; a value change raises ValueChanged.</summary>
 	public class UltraNumericEditor : NumericUpDown, ISupportInitialize
 	{
+		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
+		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public string NullText { get; set; }
 		public new object Value
 		{
@@ -71,6 +73,12 @@ namespace Infragistics.Win.UltraWinEditors
 		public ButtonDisplayStyle SpinButtonDisplayStyle { get; set; }
 		public ButtonAlignment SpinButtonAlignment { get; set; }
 		public bool SpinWrap { get; set; }
+		public SpinWrapBehavior SpinWrapBehavior { get; set; }
+
+		/// <summary>Whether the editor may hold no value (the stand-in keeps the setting).</summary>
+		public bool Nullable { get; set; }
+		public SpinButtonIntervalSettings SpinButtonIntervalSettings { get; } = new SpinButtonIntervalSettings();
+		public bool AlwaysInEditMode { get; set; }
 
 		/// <summary>The step of the spin buttons (the up-down's increment).</summary>
 		public object SpinIncrement

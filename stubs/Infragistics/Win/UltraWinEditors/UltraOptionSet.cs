@@ -7,7 +7,25 @@ namespace Infragistics.Win.UltraWinEditors
 {
     public class UltraOptionSet : Control, ISupportInitialize
     {
+        public Infragistics.Win.IUIElementDrawFilter DrawFilter { get; set; }
+        public int MinColumnWidth { get; set; }
         private readonly ValueListItemsCollection items = new ValueListItemsCollection();
+        private object dataSource;
+
+        /// <summary>The list's elements become the items (each its own data value, shown as its text).</summary>
+        public object DataSource
+        {
+            get { return this.dataSource; }
+            set
+            {
+                this.dataSource = value;
+                this.items.Clear();
+                if (value is System.Collections.IEnumerable)
+                    foreach (object element in (System.Collections.IEnumerable)value)
+                        this.items.Add(element, element == null ? string.Empty : element.ToString());
+                this.Invalidate();
+            }
+        }
 
         public UltraOptionSet()
         {

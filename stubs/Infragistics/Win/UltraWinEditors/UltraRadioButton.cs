@@ -1,4 +1,5 @@
-// Stand-in for the vendor control library (not its code): a radio button (checking it raises CheckedChanged; buttons in one container exclude each other).
+// Stand-in for the vendor control library (not its code): a radio button (checking it raises CheckedChanged; buttons in one container exclude each other, or, given a group manager, the buttons of that manager).
+using System;
 using System.ComponentModel;
 using System.Windows.Forms;
 
@@ -6,12 +7,54 @@ namespace Infragistics.Win.UltraWinEditors
 {
 	public class UltraRadioButton : RadioButton, ISupportInitialize
 	{
+		private UltraRadioButtonGroupManager groupManager;
+
 		public void BeginInit()
 		{
 		}
 
 		public void EndInit()
 		{
+		}
+
+		public new Infragistics.Win.Appearance Appearance { get; set; } = new Infragistics.Win.Appearance();
+
+		public bool UseAppStyling { get; set; } = true;
+
+		/// <summary>The manager whose buttons this one excludes instead of its container's (none: the container's).</summary>
+		public UltraRadioButtonGroupManager GroupManager
+		{
+			get { return this.groupManager; }
+			set
+			{
+				if (this.groupManager != null)
+					this.groupManager.Remove(this);
+				this.groupManager = value;
+				if (value != null)
+					value.Add(this);
+				// Buttons of a manager leave their container's grouping.
+				this.AutoCheck = value == null;
+			}
+		}
+
+		protected override void OnCheckedChanged(EventArgs e)
+		{
+			if (this.Checked && this.groupManager != null)
+				this.groupManager.OnChecked(this);
+			base.OnCheckedChanged(e);
+		}
+
+		/// <summary>A click on a managed button checks it, or unchecks it when checked and the manager allows all up.</summary>
+		protected override void OnClick(EventArgs e)
+		{
+			if (this.groupManager == null)
+			{
+				base.OnClick(e);
+				return;
+			}
+			bool check = !(this.Checked && this.groupManager.AllowAllUp);
+			base.OnClick(e);
+			this.Checked = check;
 		}
 	}
 }

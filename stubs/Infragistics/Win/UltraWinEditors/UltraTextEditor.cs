@@ -7,7 +7,17 @@ namespace Infragistics.Win.UltraWinEditors
 {
 	public class UltraTextEditor : TextBox, ISupportInitialize
 	{
+		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public event EventHandler ValueChanged;
+
+		/// <summary>Raised when one of the editor's buttons (ButtonsLeft, ButtonsRight) is clicked.</summary>
+		public event EventHandler<EditorButtonEventArgs> EditorButtonClick;
+
+		protected virtual void OnEditorButtonClick(EditorButtonEventArgs e)
+		{
+			if (this.EditorButtonClick != null)
+				this.EditorButtonClick(this, e);
+		}
 
 		/// <summary>The editor's value is its text.</summary>
 		public object Value
@@ -30,6 +40,7 @@ namespace Infragistics.Win.UltraWinEditors
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 		public IUIElementCreationFilter CreationFilter { get; set; }
 		public bool AlwaysInEditMode { get; set; }
+		public bool ShowOverflowIndicator { get; set; }
 		public System.Drawing.Color ImageTransparentColor { get; set; }
 		public EditorButtonsCollection ButtonsRight { get; } = new EditorButtonsCollection();
 		public bool Nullable { get; set; } = true;
@@ -45,6 +56,14 @@ namespace Infragistics.Win.UltraWinEditors
 			}
 		}
 		public Infragistics.Win.UltraWinSpellChecker.UltraSpellChecker SpellChecker { get; set; }
+
+		private EditorWithText editor;
+
+		/// <summary>The editor of the control; the control is its text box.</summary>
+		public EmbeddableEditorBase Editor
+		{
+			get { return this.editor ?? (this.editor = new EditorWithText { TextBox = this }); }
+		}
 
 		public void BeginInit()
 		{

@@ -8,6 +8,9 @@ namespace Infragistics.Win.UltraWinEditors
 	/// <summary>The time span shows as the box's text.</summary>
 	public class UltraTimeSpanEditor : TextBox, ISupportInitialize
 	{
+		public Infragistics.Win.TimeSpanFormat Format { get; set; }
+		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
+		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		private TimeSpan timeSpan;
 
 		public TimeSpan TimeSpan

@@ -7,6 +7,8 @@ namespace Infragistics.Win.UltraWinEditors
 {
 	public class UltraTimeZoneEditor : ComboBox, ISupportInitialize
 	{
+		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
+		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 		private readonly TimeZoneEditor editor = new TimeZoneEditor();
 

@@ -8,16 +8,18 @@ namespace Infragistics.Win.UltraWinEditors
         /// <summary>The space around the track (a size, not a WinForms Padding).</summary>
         public new System.Drawing.Size Padding { get; set; }
 
+        /// <summary>The range's lower end; a value below it moves up to it (Mono's TrackBar leaves it outside).</summary>
         public int MinValue
         {
             get { return Minimum; }
-            set { Minimum = value; }
+            set { Minimum = value; if (Value < Minimum) Value = Minimum; }
         }
 
+        /// <summary>The range's upper end; a value above it moves down to it.</summary>
         public int MaxValue
         {
             get { return Maximum; }
-            set { Maximum = value; }
+            set { Maximum = value; if (Value > Maximum) Value = Maximum; }
         }
 
         /// <summary>The value as an object.</summary>
@@ -41,7 +43,7 @@ namespace Infragistics.Win.UltraWinEditors
         public IUIElementDrawFilter DrawFilter { get; set; }
 
         /// <summary>Raised before a user action (keyboard or mouse) moves the value; the handler may change NewValue or cancel.</summary>
-        public event System.EventHandler<TrackBarValueChangingEventArgs> ValueObjectChanging;
+        public event TrackBarValueChangingEventHandler ValueObjectChanging;
 
         private int valueBeforeScroll;
         private bool mouseDown;

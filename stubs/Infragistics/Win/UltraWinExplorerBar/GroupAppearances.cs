@@ -12,6 +12,14 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			set { this.headerAppearance = value; }
 		}
 
+		private Appearance navigationPaneHeaderAppearance;
+
+		public Appearance NavigationPaneHeaderAppearance
+		{
+			get { return this.navigationPaneHeaderAppearance ?? (this.navigationPaneHeaderAppearance = new Appearance()); }
+			set { this.navigationPaneHeaderAppearance = value; }
+		}
+
 		public Appearance SelectedHeaderAppearance
 		{
 			get { return this.selectedHeaderAppearance ?? (this.selectedHeaderAppearance = new Appearance()); }

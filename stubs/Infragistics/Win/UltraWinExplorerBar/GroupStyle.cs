@@ -10,6 +10,8 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		LargeImages,
 		OutlookNavigatorControlContainer,
 		ControlContainer,
-		Office2007
+		Office2007,
+		SlimHeader,
+		Outlook
 	}
 }

@@ -141,6 +141,8 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public int ColumnSpacing { get; set; }
 		public int ColumnCount { get; set; } = 1;
 		public bool NavigationOverflowButtonAreaVisible { get; set; } = true;
+		/// <summary>When the navigation pane expands or collapses; the stand-in only keeps it.</summary>
+		public NavigationPaneExpansionMode NavigationPaneExpansionMode { get; set; }
 
 		public ImageList ImageListLarge { get; set; }
 		public Size ImageSizeLarge { get; set; }
@@ -153,6 +155,45 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public StateButtonCheckStyle StateButtonCheckStyle { get; set; }
 		public int GroupSpacing { get; set; }
 		public DefaultableBoolean AcceptsFocus { get; set; }
+		public bool ShowDefaultContextMenu { get; set; } = true;
+
+		/// <summary>The item last activated (set by code or a click).</summary>
+		public UltraExplorerBarItem ActiveItem { get; set; }
+
+		private UltraExplorerBarItem checkedItem;
+
+		/// <summary>The bar's one checked item: setting it unchecks the previous one and checks the new one (each raising ItemCheckStateChanged).</summary>
+		public UltraExplorerBarItem CheckedItem
+		{
+			get { return this.checkedItem != null && this.checkedItem.Checked ? this.checkedItem : null; }
+			set
+			{
+				UltraExplorerBarItem previous = this.checkedItem;
+				this.checkedItem = value;
+				if (previous != null && previous != value)
+					previous.Checked = false;
+				if (value != null)
+					value.Checked = true;
+				this.Invalidate();
+			}
+		}
+
+		/// <summary>The first item of any group with the key, or null.</summary>
+		public UltraExplorerBarItem GetItemByKey(string key)
+		{
+			foreach (UltraExplorerBarGroup group in this.groups)
+				foreach (UltraExplorerBarItem item in group.Items)
+					if (item.Key == key)
+						return item;
+			return null;
+		}
+
+		/// <summary>The bar's appearance, then control-coloured defaults.</summary>
+		public void ResolveAppearance(ref AppearanceData appData, ref AppearancePropFlags requestedProps)
+		{
+			AppearanceData.Merge(ref appData, this.Appearance, ref requestedProps);
+			AppearanceData.ResolveDefaults(ref appData, SystemColors.Control, ref requestedProps);
+		}
 		public IUIElementDrawFilter DrawFilter { get; set; }
 
 		private IUIElementCreationFilter creationFilter;
@@ -284,8 +325,12 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			{
 				if (!this.GetItemBounds(i).Contains(e.Location))
 					continue;
+				this.ActiveItem = selected.Items[i];
 				if (this.ItemClick != null)
 					this.ItemClick(this, new ItemEventArgs(selected.Items[i]));
+				// In the toolbox style the clicked item becomes the bar's checked item.
+				if (this.Style == UltraExplorerBarStyle.VisualStudio2005Toolbox)
+					this.CheckedItem = selected.Items[i];
 				// A radio-button item is checked by the click (its group's other items unchecked).
 				if (this.ItemSettings.Style == ItemStyle.RadioButton || selected.Items[i].Settings.Style == ItemStyle.RadioButton)
 				{

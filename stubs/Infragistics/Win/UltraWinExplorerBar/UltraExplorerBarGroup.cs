@@ -25,6 +25,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public string Key { get; set; }
 		public string Text { get; set; }
 		public string ForceApplyResources { get; set; }
+		public bool Visible { get; set; } = true;
 		private UltraExplorerBarContainerControl container;
 
 		/// <summary>The panel the group shows in place of items (control container style); made on first use and added to the bar.</summary>

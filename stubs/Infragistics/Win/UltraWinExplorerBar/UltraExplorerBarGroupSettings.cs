@@ -15,8 +15,12 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public GroupStyle Style { get; set; }
 		public int ContainerHeight { get; set; }
 		public DefaultableBoolean AllowDrag { get; set; }
+		public DefaultableBoolean AllowEdit { get; set; }
+		public DefaultableBoolean AllowItemDrop { get; set; }
+		public ItemSortType ItemSort { get; set; }
 		public DefaultableBoolean ShowExpansionIndicator { get; set; }
 		public DefaultableBoolean HeaderVisible { get; set; }
+		public UIElementBorderStyle BorderStyleItemArea { get; set; }
 		public ItemAreaInnerMargins ItemAreaInnerMargins { get; } = new ItemAreaInnerMargins();
 		public ItemAreaOuterMargins ItemAreaOuterMargins { get; } = new ItemAreaOuterMargins();
 	}

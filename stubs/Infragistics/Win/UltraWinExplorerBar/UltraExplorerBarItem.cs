@@ -30,6 +30,33 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			}
 		}
 		public string ForceApplyResources { get; set; }
+		public bool Visible { get; set; } = true;
+
+		/// <summary>Shows the item's group in the bar.</summary>
+		public void EnsureItemInView()
+		{
+			if (this.Group != null && this.Group.Bar != null)
+				this.Group.Bar.SelectedGroup = this.Group;
+		}
+
+		/// <summary>The item's small appearance (the checked one first while checked), its group's item settings, the bar's item settings and appearance, then window-coloured defaults.</summary>
+		public void ResolveAppearance(ref AppearanceData appData, ref AppearancePropFlags requestedProps, bool isActive, bool isChecked, bool isHotTracked, bool isSelected)
+		{
+			UltraExplorerBar bar = this.Group == null ? null : this.Group.Bar;
+			if (isChecked)
+				AppearanceData.Merge(ref appData, this.Settings.AppearancesSmall.CheckedAppearance, ref requestedProps);
+			AppearanceData.Merge(ref appData, this.Settings.AppearancesSmall.Appearance, ref requestedProps);
+			if (this.Group != null)
+				AppearanceData.Merge(ref appData, this.Group.ItemSettings.AppearancesSmall.Appearance, ref requestedProps);
+			if (bar != null)
+			{
+				if (isChecked)
+					AppearanceData.Merge(ref appData, bar.ItemSettings.AppearancesSmall.CheckedAppearance, ref requestedProps);
+				AppearanceData.Merge(ref appData, bar.ItemSettings.AppearancesSmall.Appearance, ref requestedProps);
+				AppearanceData.Merge(ref appData, bar.Appearance, ref requestedProps);
+			}
+			AppearanceData.ResolveDefaults(ref appData, System.Drawing.SystemColors.Window, ref requestedProps);
+		}
 		public UltraExplorerBarItemSettings Settings { get; } = new UltraExplorerBarItemSettings();
 	}
 }

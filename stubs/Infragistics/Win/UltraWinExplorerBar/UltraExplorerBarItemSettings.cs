@@ -4,6 +4,9 @@ namespace Infragistics.Win.UltraWinExplorerBar
 	public class UltraExplorerBarItemSettings
 	{
 		public ItemStyle Style { get; set; }
+		public ItemDragStyle AllowDragCopy { get; set; }
+		public ItemDragStyle AllowDragMove { get; set; }
+		public DefaultableBoolean AllowEdit { get; set; }
 		public ItemAppearances AppearancesSmall { get; } = new ItemAppearances();
 		public ItemAppearances AppearancesLarge { get; } = new ItemAppearances();
 	}

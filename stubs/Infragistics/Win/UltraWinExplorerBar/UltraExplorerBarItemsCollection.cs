@@ -39,6 +39,14 @@ namespace Infragistics.Win.UltraWinExplorerBar
 				bar.OnItemRemoved(item);
 		}
 
+		/// <summary>Adds an item with the key and text.</summary>
+		public UltraExplorerBarItem Add(string key, string text)
+		{
+			UltraExplorerBarItem item = new UltraExplorerBarItem { Key = key, Text = text };
+			this.Add(item);
+			return item;
+		}
+
 		public void AddRange(UltraExplorerBarItem[] items)
 		{
 			foreach (UltraExplorerBarItem item in items)

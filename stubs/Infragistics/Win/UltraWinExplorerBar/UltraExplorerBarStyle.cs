@@ -5,8 +5,8 @@ namespace Infragistics.Win.UltraWinExplorerBar
 	{
 		ExplorerBar,
 		Listbar,
-		OutlookNavigationPane,
 		Toolbox,
+		OutlookNavigationPane,
 		VisualStudio2005Toolbox
 	}
 }

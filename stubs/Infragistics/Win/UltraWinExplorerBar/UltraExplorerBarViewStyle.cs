@@ -10,6 +10,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		Office2003,
 		Office2007,
 		OutlookExpress,
-		Vista
+		Vista,
+		Outlook
 	}
 }

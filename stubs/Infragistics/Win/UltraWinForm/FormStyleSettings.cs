@@ -13,6 +13,32 @@ namespace Infragistics.Win.UltraWinForm
         }
 
         public FormDisplayStyle FormDisplayStyle { get; set; }
+
+        private Appearance captionAreaAppearance;
+        private Appearance captionAreaActiveAppearance;
+        private Appearance formBorderAppearance;
+
+        /// <summary>The appearances of the caption area and border, made on first use.</summary>
+        public Appearance CaptionAreaAppearance
+        {
+            get { return captionAreaAppearance ?? (captionAreaAppearance = new Appearance()); }
+            set { captionAreaAppearance = value; }
+        }
+
+        public Appearance CaptionAreaActiveAppearance
+        {
+            get { return captionAreaActiveAppearance ?? (captionAreaActiveAppearance = new Appearance()); }
+            set { captionAreaActiveAppearance = value; }
+        }
+
+        public Appearance FormBorderAppearance
+        {
+            get { return formBorderAppearance ?? (formBorderAppearance = new Appearance()); }
+            set { formBorderAppearance = value; }
+        }
+
+        /// <summary>The appearances of the caption's buttons.</summary>
+        public CaptionButtonsAppearances CaptionButtonsAppearances { get; } = new CaptionButtonsAppearances();
         public UltraFormStyle Style { get; set; }
 
         private string caption;

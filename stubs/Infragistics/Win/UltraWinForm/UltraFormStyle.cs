@@ -23,5 +23,9 @@ namespace Infragistics.Win.UltraWinForm
         OpenOffice,
         OfficeAppStyle,
         Glossy,
+        ControlBox,
+        Mac,
+        GlassForm,
+        TitledWindowLight,
     }
 }

@@ -6,6 +6,8 @@ namespace Infragistics.Win.UltraWinGrid
 		No,
 		FixedAddRowOnTop,
 		TemplateOnTop,
-		TemplateOnBottom
+		TemplateOnBottom,
+		TemplateOnTopWithTabRepeat,
+		FixedAddRowOnBottom
 	}
 }

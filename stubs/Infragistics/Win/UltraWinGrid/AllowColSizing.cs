@@ -4,6 +4,8 @@ namespace Infragistics.Win.UltraWinGrid
 	public enum AllowColSizing
 	{
 		Default,
-		None
+		None,
+		Free,
+		Synchronized
 	}
 }

@@ -4,7 +4,10 @@ namespace Infragistics.Win.UltraWinGrid
 	public enum AllowRowSummaries
 	{
 		Default,
+		True,
 		False,
-		True
+		BasedOnDataType,
+		SingleSummary,
+		SingleSummaryBasedOnDataType
 	}
 }

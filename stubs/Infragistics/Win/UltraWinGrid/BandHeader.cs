@@ -3,6 +3,7 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class BandHeader : HeaderBase
 	{
+		public TextOrientationInfo TextOrientation { get; set; }
 		private readonly UltraGridBand band;
 
 		internal BandHeader(UltraGridBand band)

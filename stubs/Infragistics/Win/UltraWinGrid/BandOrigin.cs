@@ -4,6 +4,7 @@ namespace Infragistics.Win.UltraWinGrid
 	public enum BandOrigin
 	{
 		PreRowArea,
-		RowSelector
+		RowSelector,
+		RowCellArea
 	}
 }

@@ -13,6 +13,18 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.bands.Count; }
 		}
 
+		/// <summary>The band with the key.</summary>
+		public UltraGridBand this[string key]
+		{
+			get
+			{
+				foreach (UltraGridBand band in this)
+					if (band.Key == key)
+						return band;
+				throw new System.ArgumentException("No band with the key '" + key + "'.", "key");
+			}
+		}
+
 		public UltraGridBand this[int index]
 		{
 			get { return this.bands[index]; }

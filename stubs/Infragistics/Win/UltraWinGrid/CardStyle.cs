@@ -4,8 +4,8 @@ namespace Infragistics.Win.UltraWinGrid
 	public enum CardStyle
 	{
 		MergedLabels,
-		Compressed,
 		StandardLabels,
-		VariableHeight
+		VariableHeight,
+		Compressed
 	}
 }

@@ -19,6 +19,12 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this[this.row.Band.Columns[key]]; }
 		}
 
+		/// <summary>The cell of the band's column at the index.</summary>
+		public UltraGridCell this[int index]
+		{
+			get { return this[this.row.Band.Columns[index]]; }
+		}
+
 		public UltraGridCell this[UltraGridColumn column]
 		{
 			get

@@ -37,6 +37,14 @@ namespace Infragistics.Win.UltraWinGrid
 			return column;
 		}
 
+		/// <summary>Adds an unbound column with the key and the header caption.</summary>
+		public UltraGridColumn Add(string key, string caption)
+		{
+			UltraGridColumn column = this.Add(key);
+			column.Header.Caption = caption;
+			return column;
+		}
+
 		internal void Clear()
 		{
 			this.columns.Clear();
@@ -81,6 +89,11 @@ namespace Infragistics.Win.UltraWinGrid
 		public UltraGridColumn this[int index]
 		{
 			get { return this.columns[index]; }
+		}
+
+		public int IndexOf(UltraGridColumn column)
+		{
+			return this.columns.IndexOf(column);
 		}
 	}
 }

@@ -3,7 +3,7 @@ using System;
 
 namespace Infragistics.Win.UltraWinGrid
 {
-	public class ErrorEventArgs : EventArgs
+	public class ErrorEventArgs : System.ComponentModel.CancelEventArgs
 	{
 		public ErrorEventArgs(Exception exception)
 		{
@@ -17,6 +17,15 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.Exception == null ? string.Empty : this.Exception.Message; }
 		}
 
-		public bool Cancel { get; set; }
+		/// <summary>An error of an operation on several cells.</summary>
+		public ErrorEventArgs(Exception exception, MultiCellOperationErrorInfo multiCellOperationErrorInfo)
+			: this(exception)
+		{
+			this.ErrorType = ErrorType.MultiCellOperation;
+			this.MultiCellOperationErrorInfo = multiCellOperationErrorInfo;
+		}
+
+		public ErrorType ErrorType { get; private set; }
+		public MultiCellOperationErrorInfo MultiCellOperationErrorInfo { get; private set; }
 	}
 }

@@ -9,6 +9,13 @@ namespace Infragistics.Win.UltraWinGrid
 			this.CompareValue = compareValue;
 		}
 
+		public FilterCondition(UltraGridColumn column, FilterComparisionOperator comparisionOperator, object compareValue)
+		{
+			this.Column = column;
+			this.ComparisionOperator = comparisionOperator;
+			this.CompareValue = compareValue;
+		}
+
 		protected FilterCondition()
 		{
 		}

@@ -3,6 +3,8 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class GroupByBox
 	{
+		public GroupByBoxStyle Style { get; set; }
+		public bool Hidden { get; set; }
 		private Appearance appearance;
 		private Appearance bandLabelAppearance;
 		private Appearance promptAppearance;

@@ -18,6 +18,12 @@ namespace Infragistics.Win.UltraWinGrid
 			this.band = band;
 		}
 
+		/// <summary>Adds a group with no key to the band.</summary>
+		public UltraGridGroup Add()
+		{
+			return this.Add(null);
+		}
+
 		/// <summary>Adds a group with the key to the band.</summary>
 		public UltraGridGroup Add(string key)
 		{

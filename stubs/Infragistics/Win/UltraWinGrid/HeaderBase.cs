@@ -23,6 +23,16 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		public string Caption { get; set; }
+
+		/// <summary>The column of a column header (null for other headers).</summary>
+		public UltraGridColumn Column
+		{
+			get
+			{
+				ColumnHeader columnHeader = this as ColumnHeader;
+				return columnHeader == null ? null : columnHeader.Column;
+			}
+		}
 		public Appearance Appearance { get { return this.appearance ?? (this.appearance = new Appearance()); } set { this.appearance = value; } }
 		private Appearance appearance;
 		public int Height { get; set; } = 20;

@@ -7,5 +7,7 @@ namespace Infragistics.Win.UltraWinGrid
 		Select,
 		SortSingle,
 		SortMulti,
+		ExternalSortSingle,
+		ExternalSortMulti,
 	}
 }

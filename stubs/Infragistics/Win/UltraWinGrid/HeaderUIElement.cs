@@ -4,7 +4,7 @@ using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinGrid
 {
-	public class HeaderUIElement : UIElement
+	public class HeaderUIElement : HeaderUIElementBase
 	{
 		private readonly HeaderBase header;
 		private string text;

@@ -11,5 +11,10 @@ namespace Infragistics.Win.UltraWinGrid
 		NoDataSourceMessageAppearance,
 		NoRowsInDataSourceMessageAppearance,
 		NoVisibleRowsMessageAppearance,
+		HeaderCheckBoxAlignment,
+		HeaderCheckBoxSynchronization,
+		HeaderCheckBoxVisibility,
+		CheckedListSettings,
+		VisiblePosition,
 	}
 }

@@ -10,5 +10,14 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 		}
 
+		public UltraGridLayout Layout { get; internal set; }
+		/// <summary>The region's element: the grid's client area.</summary>
+		public UIElement GetUIElement(ColScrollRegion colScrollRegion)
+		{
+			UltraGrid grid = this.Layout == null ? null : this.Layout.Grid;
+			if (grid == null)
+				return null;
+			return new RowColRegionIntersectionUIElement(grid.DisplayLayout.UIElement) { Rect = grid.ClientRectangle };
+		}
 	}
 }

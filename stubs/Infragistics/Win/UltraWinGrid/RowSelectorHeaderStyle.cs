@@ -5,6 +5,7 @@ namespace Infragistics.Win.UltraWinGrid
 	{
 		Default,
 		ColumnChooserButtonWithSeparator,
-		ExtendFirstColumn
+		ExtendFirstColumn,
+		ColumnChooserButton
 	}
 }

@@ -59,6 +59,32 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
+		public void CollapseAll(bool recursive)
+		{
+			foreach (UltraGridRow row in this)
+			{
+				row.Expanded = false;
+				if (recursive)
+					foreach (RowsCollection childRows in row.ChildRowsCollections)
+						childRows.CollapseAll(true);
+			}
+		}
+
+		private UltraGridRow templateAddRow;
+
+		/// <summary>The row for adding a row to this collection where its band's layout offers an add row (null otherwise).</summary>
+		public UltraGridRow TemplateAddRow
+		{
+			get
+			{
+				UltraGridBand band = this.Band;
+				AllowAddNew allowAddNew = band.Override.AllowAddNew != AllowAddNew.No ? band.Override.AllowAddNew : this.grid.DisplayLayout.Override.AllowAddNew;
+				if (allowAddNew == AllowAddNew.No || this.List == null)
+					return null;
+				return this.templateAddRow ?? (this.templateAddRow = new UltraGridRow(this.grid, null) { ParentCollection = this });
+			}
+		}
+
 		public int Count
 		{
 			get { return this.List == null ? 0 : this.List.Count; }
@@ -93,6 +119,15 @@ namespace Infragistics.Win.UltraWinGrid
 			return this.GetEnumerator();
 		}
 
+		/// <summary>Adds a new item to the bound list (an IBindingList) and gives its row; null when the list can't add.</summary>
+		internal UltraGridRow AddNewRow()
+		{
+			System.ComponentModel.IBindingList list = this.List as System.ComponentModel.IBindingList;
+			if (list == null || !list.AllowNew)
+				return null;
+			return this.GetRow(list.AddNew());
+		}
+
 		private UltraGridRow GetRow(object listObject)
 		{
 			DataRowView view = listObject as DataRowView;
@@ -114,7 +149,7 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return false; }
 		}
 
-		public SummaryValuesCollection SummaryValues { get { return this.summaryValues ?? (this.summaryValues = new SummaryValuesCollection()); } }
+		public SummaryValuesCollection SummaryValues { get { return this.summaryValues ?? (this.summaryValues = new SummaryValuesCollection(this)); } }
 		private SummaryValuesCollection summaryValues;
 	}
 }

@@ -4,6 +4,8 @@ namespace Infragistics.Win.UltraWinGrid
 	public enum SelectType
 	{
 		None,
-		Single
+		Single,
+		Default,
+		Extended
 	}
 }

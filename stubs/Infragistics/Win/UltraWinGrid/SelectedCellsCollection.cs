@@ -46,5 +46,11 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			return this.GetEnumerator();
 		}
+		/// <summary>Empties the selection and raises the grid's AfterSelectChange.</summary>
+		public void Clear()
+		{
+			this.cells.Clear();
+			this.grid.OnAfterSelectChange(new AfterSelectChangeEventArgs(typeof(UltraGridCell)));
+		}
 	}
 }

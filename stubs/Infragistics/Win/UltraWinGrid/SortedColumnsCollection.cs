@@ -34,6 +34,14 @@ namespace Infragistics.Win.UltraWinGrid
 			return this.columns.Count - 1;
 		}
 
+		/// <summary>Drops every sorted column; they lose their sort indicators.</summary>
+		public void Clear()
+		{
+			foreach (UltraGridColumn column in this.columns)
+				column.SortIndicator = SortIndicator.None;
+			this.columns.Clear();
+		}
+
 		public IEnumerator<UltraGridColumn> GetEnumerator()
 		{
 			return this.columns.GetEnumerator();
@@ -42,6 +50,10 @@ namespace Infragistics.Win.UltraWinGrid
 		IEnumerator IEnumerable.GetEnumerator()
 		{
 			return this.GetEnumerator();
+		}
+		public int Add(UltraGridColumn column, bool descending, bool groupBy)
+		{
+			return this.Add(column.Key, descending, groupBy);
 		}
 	}
 }

@@ -3,7 +3,7 @@ using System.Collections.Generic;
 
 namespace Infragistics.Win.UltraWinGrid
 {
-	public class SummariesCollection
+	public class SummariesCollection : IEnumerable<SummarySettings>
 	{
 		private readonly List<SummarySettings> summaries = new List<SummarySettings>();
 
@@ -31,6 +31,38 @@ namespace Infragistics.Win.UltraWinGrid
 			return summary;
 		}
 
+		/// <summary>Adds a summary of the type over the source column, shown at the position.</summary>
+		public SummarySettings Add(SummaryType summaryType, UltraGridColumn sourceColumn, SummaryPosition summaryPosition)
+		{
+			SummarySettings summary = new SummarySettings { SummaryType = summaryType, SourceColumn = sourceColumn, SummaryPosition = summaryPosition, SummaryPositionColumn = sourceColumn };
+			summary.Band = sourceColumn == null ? null : sourceColumn.Band;
+			this.summaries.Add(summary);
+			return summary;
+		}
+
+		/// <summary>Adds a summary of the type over the source column under the key.</summary>
+		public SummarySettings Add(string key, SummaryType summaryType, UltraGridColumn sourceColumn)
+		{
+			SummarySettings summary = this.Add(summaryType, sourceColumn, SummaryPosition.UseSummaryPositionColumn);
+			summary.Key = key;
+			return summary;
+		}
+
+		public IEnumerator<SummarySettings> GetEnumerator()
+		{
+			return this.summaries.GetEnumerator();
+		}
+
+		System.Collections.IEnumerator System.Collections.IEnumerable.GetEnumerator()
+		{
+			return this.summaries.GetEnumerator();
+		}
+
+		public void AddRange(SummarySettings[] summaries)
+		{
+			this.summaries.AddRange(summaries);
+		}
+
 		public void Remove(SummarySettings summary)
 		{
 			this.summaries.Remove(summary);
@@ -40,6 +72,17 @@ namespace Infragistics.Win.UltraWinGrid
 		public int GetLeftOfLeftMostSummary(UltraGridSummaryRow summaryRow)
 		{
 			return 0;
+		}
+		public void Clear()
+		{
+			this.summaries.Clear();
+		}
+		/// <summary>Adds a summary of the type over the source column under the key, shown at the position.</summary>
+		public SummarySettings Add(string key, SummaryType summaryType, UltraGridColumn sourceColumn, SummaryPosition summaryPosition)
+		{
+			SummarySettings summary = this.Add(summaryType, sourceColumn, summaryPosition);
+			summary.Key = key;
+			return summary;
 		}
 	}
 }

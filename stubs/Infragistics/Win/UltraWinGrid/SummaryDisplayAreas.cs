@@ -7,6 +7,7 @@ namespace Infragistics.Win.UltraWinGrid
 	public enum SummaryDisplayAreas
 	{
 		None = 0,
-		Top = 1
+		Top = 1,
+		Default = 2
 	}
 }

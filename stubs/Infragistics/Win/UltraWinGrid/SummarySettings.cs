@@ -3,11 +3,32 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class SummarySettings : Infragistics.Win.CalcEngine.IFormulaProvider
 	{
+		internal SummarySettings()
+		{
+		}
+
+		/// <summary>The designer's form: a summary of the type and formula, shown at the column named by key.</summary>
+		public SummarySettings(string key, SummaryType summaryType, string formula, UltraGridColumn sourceColumn, int sourceColumnIndex, bool sourceColumnIsInCurrentBand,
+			string summaryPositionBandKey, int summaryPositionBandIndex, SummaryPosition summaryPosition, string summaryPositionColumnKey, int summaryPositionColumnIndex, bool summaryPositionColumnIsInCurrentBand)
+		{
+			this.Key = key;
+			this.SummaryType = summaryType;
+			this.Formula = formula;
+			this.SummaryPosition = summaryPosition;
+			this.SummaryPositionColumnKey = summaryPositionColumnKey;
+		}
+
+		public SummaryType SummaryType { get; set; }
+		public UltraGridColumn SourceColumn { get; set; }
+		internal string SummaryPositionColumnKey { get; private set; }
+		public string DisplayFormat { get; set; }
+		public Appearance GroupBySummaryValueAppearance { get; set; }
 		public string Formula { get; set; }
 		public UltraGridBand Band { get; internal set; }
 		public string Key { get; internal set; }
 		public SummaryPosition SummaryPosition { get; set; }
 		public UltraGridColumn SummaryPositionColumn { get; set; }
 		public SummaryDisplayAreas SummaryDisplayArea { get; set; }
+		public string ToolTipText { get; set; }
 	}
 }

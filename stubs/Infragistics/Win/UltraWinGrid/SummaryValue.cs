@@ -13,5 +13,6 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			AppearanceData.Merge(ref appData, this.Appearance, ref flags);
 		}
+		public string ToolTipText { get; set; }
 	}
 }

@@ -14,6 +14,33 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.values.Count; }
 		}
 
+		private readonly RowsCollection rows;
+
+		public SummaryValuesCollection()
+		{
+		}
+
+		/// <summary>The summary values of the rows (made on first use for each summary of their band).</summary>
+		internal SummaryValuesCollection(RowsCollection rows)
+		{
+			this.rows = rows;
+		}
+
+		/// <summary>The value of the summary with the key (null when the rows' band has no such summary).</summary>
+		public SummaryValue this[string key]
+		{
+			get
+			{
+				SummaryValue value = this.values.Find(v => v.SummarySettings != null && v.SummarySettings.Key == key);
+				if (value == null && this.rows != null && this.rows.Band.Summaries.Exists(key))
+				{
+					value = new SummaryValue { SummarySettings = this.rows.Band.Summaries[key], ParentRows = this.rows, ParentCollection = this };
+					this.values.Add(value);
+				}
+				return value;
+			}
+		}
+
 		public SummaryValue this[int index]
 		{
 			get { return this.values[index]; }

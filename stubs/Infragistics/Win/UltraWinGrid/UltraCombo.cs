@@ -4,8 +4,93 @@ using System.ComponentModel;
 
 namespace Infragistics.Win.UltraWinGrid
 {
-	public class UltraCombo : UltraDropDownBase, ISupportInitialize
+	public class UltraCombo : UltraDropDownBase, ISupportInitialize, Infragistics.Win.ICheckedItemList
 	{
+		/// <summary>The layout of the combo's list (the grid the rows are bound in).</summary>
+		public UltraGridLayout DisplayLayout
+		{
+			get { return this.list.DisplayLayout; }
+		}
+
+		public UltraCombo()
+		{
+			// The list's layout is initialized once it is bound; the combo reports it as its own.
+			this.list.InitializeLayout += (sender, e) =>
+			{
+				if (this.InitializeLayout != null)
+					this.InitializeLayout(this, e);
+			};
+		}
+
+		public event InitializeLayoutEventHandler InitializeLayout;
+		public event EventHandler<Infragistics.Win.PropertyChangedEventArgs> PropertyChanged;
+		public event EventHandler<Infragistics.Win.EditorCheckedListSettings.CheckStateChangedEventArgs> CheckStateChanged;
+
+		private CheckedListSettings checkedListSettings;
+
+		/// <summary>The list's check box settings; a change of one raises PropertyChanged (CheckedListSettings, triggered by the setting).</summary>
+		public CheckedListSettings CheckedListSettings
+		{
+			get
+			{
+				if (this.checkedListSettings == null)
+				{
+					this.checkedListSettings = new CheckedListSettings();
+					this.checkedListSettings.Changed = id =>
+					{
+						if (this.PropertyChanged != null)
+							this.PropertyChanged(this, new Infragistics.Win.PropertyChangedEventArgs(new Infragistics.Shared.PropChangeInfo(this, PropertyIds.CheckedListSettings, new Infragistics.Shared.PropChangeInfo(this.checkedListSettings, id))));
+					};
+				}
+				return this.checkedListSettings;
+			}
+		}
+
+		/// <summary>The row's check state: the value of its CheckStateMember cell.</summary>
+		public System.Windows.Forms.CheckState GetCheckState(int index)
+		{
+			string member = this.CheckedListSettings.CheckStateMember;
+			if (string.IsNullOrEmpty(member))
+				return System.Windows.Forms.CheckState.Unchecked;
+			object value = this.Rows[index].Cells[member].Value;
+			return value is bool && (bool)value ? System.Windows.Forms.CheckState.Checked : System.Windows.Forms.CheckState.Unchecked;
+		}
+
+		/// <summary>Sets the row's CheckStateMember cell and raises CheckStateChanged (and ValueChanged while the value is the checked items).</summary>
+		public void SetCheckState(int index, System.Windows.Forms.CheckState checkState)
+		{
+			string member = this.CheckedListSettings.CheckStateMember;
+			if (string.IsNullOrEmpty(member) || this.GetCheckState(index) == checkState)
+				return;
+			UltraGridRow row = this.Rows[index];
+			row.Cells[member].Value = checkState == System.Windows.Forms.CheckState.Checked;
+			if (this.CheckStateChanged != null)
+				this.CheckStateChanged(this, new Infragistics.Win.EditorCheckedListSettings.CheckStateChangedEventArgs(row));
+			if (this.ChecksMakeValue && this.ValueChanged != null)
+				this.ValueChanged(this, EventArgs.Empty);
+		}
+
+		/// <summary>Whether the value is the list of the checked rows' values.</summary>
+		private bool ChecksMakeValue
+		{
+			get { return !string.IsNullOrEmpty(this.CheckedListSettings.CheckStateMember) && this.CheckedListSettings.EditorValueSource == Infragistics.Win.EditorWithComboValueSource.CheckedItems; }
+		}
+
+		/// <summary>The ValueMember values of the checked rows.</summary>
+		System.Collections.IList Infragistics.Win.ICheckedItemList.Value
+		{
+			get
+			{
+				System.Collections.ArrayList values = new System.Collections.ArrayList();
+				for (int i = 0; i < this.Rows.Count; i++)
+					if (this.GetCheckState(i) == System.Windows.Forms.CheckState.Checked)
+						values.Add(!string.IsNullOrEmpty(this.ValueMember) && this.Rows[i].Band.Columns.Exists(this.ValueMember) ? this.Rows[i].Cells[this.ValueMember].Value : ItemMember(this.Rows[i].ListObject, this.ValueMember));
+				return values;
+			}
+		}
+		public string SelectedText { get; set; }
+		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
+		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		private object value;
 
 		public event EventHandler ValueChanged;
@@ -16,30 +101,133 @@ namespace Infragistics.Win.UltraWinGrid
 		public event EventHandler<Infragistics.Win.UltraWinEditors.BeforeEditorButtonDropDownEventArgs> BeforeEditorButtonDropDown;
 		public event EventHandler<Infragistics.Win.UltraWinEditors.BeforeCheckStateChangedEventArgs> BeforeEditorButtonCheckStateChanged;
 
+		/// <summary>The value: with check boxes whose states make the value, the list of the checked rows' values.</summary>
 		public object Value
 		{
-			get { return this.value; }
+			get { return this.ChecksMakeValue ? ((Infragistics.Win.ICheckedItemList)this).Value : this.value; }
 			set
 			{
 				if (object.Equals(this.value, value))
 					return;
 				this.value = value;
+				// The row of the value (if the list holds it) becomes the selected row and gives the text.
+				this.selectedRow = null;
+				foreach (UltraGridRow row in this.Rows)
+					if (object.Equals(ItemMember(row.ListObject, this.ValueMember), value))
+					{
+						this.selectedRow = row;
+						this.Text = Convert.ToString(ItemMember(row.ListObject, this.DisplayMember));
+						break;
+					}
 				if (this.ValueChanged != null)
 					this.ValueChanged(this, EventArgs.Empty);
 			}
 		}
 
-		public object DataSource { get; set; }
+		private object dataSource;
+		private UltraGridRow selectedRow;
+		/// <summary>The grid of the combo's list (not shown): one row per item of the data source.</summary>
+		private readonly UltraGrid list = new UltraGrid();
+
+		/// <summary>Setting it lists the source's items as the combo's rows (a source that is no list, such as a dictionary, lists its entries).</summary>
+		public object DataSource
+		{
+			get { return this.dataSource; }
+			set
+			{
+				this.dataSource = value;
+				this.selectedRow = null;
+				bool isList = value == null || value is System.Collections.IList || value is IListSource;
+				this.list.DataSource = isList ? value : new System.Collections.ArrayList(new System.Collections.Generic.List<object>(System.Linq.Enumerable.Cast<object>((System.Collections.IEnumerable)value)));
+			}
+		}
+
+		public RowsCollection Rows
+		{
+			get { return this.list.Rows; }
+		}
+
+		/// <summary>Selecting a row gives the combo that row's display text and value.</summary>
+		public UltraGridRow SelectedRow
+		{
+			get { return this.selectedRow; }
+			set
+			{
+				if (value == null)
+				{
+					this.selectedRow = null;
+					this.Value = null;
+					return;
+				}
+				this.Value = ItemMember(value.ListObject, this.ValueMember);
+				this.selectedRow = value;
+				this.Text = Convert.ToString(ItemMember(value.ListObject, this.DisplayMember));
+				// Selecting a row (as picking it from the list does) raises RowSelected.
+				if (this.RowSelected != null)
+					this.RowSelected(this, new RowSelectedEventArgs { Row = value });
+			}
+		}
+
+		/// <summary>The item's member of that name (the item itself when no member is named).</summary>
+		private static object ItemMember(object item, string member)
+		{
+			if (item == null || string.IsNullOrEmpty(member))
+				return item;
+			PropertyDescriptor property = TypeDescriptor.GetProperties(item)[member];
+			return property == null ? null : property.GetValue(item);
+		}
+
+		public UltraComboStyle DropDownStyle { get; set; }
+		public int DropDownWidth { get; set; }
+		public int MaxDropDownItems { get; set; }
 		public string DisplayMember { get; set; }
 		public string ValueMember { get; set; }
 		public Infragistics.Win.AutoCompleteMode AutoCompleteMode { get; set; }
 
+		/// <summary>Until EndInit the list keeps a data source set and binds it then (after the designer's bands are in place).</summary>
 		public void BeginInit()
 		{
+			this.list.BeginInit();
 		}
 
 		public void EndInit()
 		{
+			this.list.EndInit();
 		}
+
+		/// <summary>Drawn plainly: the text in a box with a drop-down arrow.</summary>
+		protected override void OnPaint(System.Windows.Forms.PaintEventArgs e)
+		{
+			base.OnPaint(e);
+			System.Drawing.Rectangle box = new System.Drawing.Rectangle(0, 0, this.Width - 1, this.Height - 1);
+			e.Graphics.FillRectangle(System.Drawing.SystemBrushes.Window, box);
+			e.Graphics.DrawRectangle(System.Drawing.SystemPens.ControlDark, box);
+			System.Windows.Forms.TextRenderer.DrawText(e.Graphics, this.Text, this.Font, new System.Drawing.Rectangle(2, 0, this.Width - 20, this.Height), this.ForeColor, System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.Left);
+			System.Windows.Forms.ControlPaint.DrawComboButton(e.Graphics, this.Width - 18, 1, 17, this.Height - 2, System.Windows.Forms.ButtonState.Flat);
+		}
+
+		/// <summary>A click drops down the rows' display texts; picking one selects its row.</summary>
+		protected override void OnMouseDown(System.Windows.Forms.MouseEventArgs e)
+		{
+			if (e.Button != System.Windows.Forms.MouseButtons.Left)
+			{
+				base.OnMouseDown(e);
+				return;
+			}
+			System.Windows.Forms.ContextMenuStrip menu = new System.Windows.Forms.ContextMenuStrip();
+			foreach (UltraGridRow row in this.Rows)
+			{
+				UltraGridRow picked = row;
+				menu.Items.Add(Convert.ToString(ItemMember(row.ListObject, this.DisplayMember)), null, (sender, args) => { this.SelectedRow = picked; this.Invalidate(); });
+			}
+			menu.Show(this, new System.Drawing.Point(0, this.Height));
+		}
+
+		protected override void OnTextChanged(EventArgs e)
+		{
+			base.OnTextChanged(e);
+			this.Invalidate();
+		}
+		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 	}
 }

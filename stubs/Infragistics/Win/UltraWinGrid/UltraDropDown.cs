@@ -26,15 +26,37 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The field of the rows that a cell shows (the value member when none is set).</summary>
 		public string DisplayMember { get; set; }
 
-		public object DataSource { get; private set; }
-		public string DataMember { get; private set; }
+		private object dataSource;
+
+		/// <summary>Setting it binds the drop-down to the source (with the data member kept).</summary>
+		public object DataSource
+		{
+			get { return this.dataSource; }
+			set { this.SetDataBinding(value, this.DataMember); }
+		}
+
+		/// <summary>Setting it binds the drop-down to that member of the data source.</summary>
+		public string DataMember
+		{
+			get { return this.dataMember; }
+			set { this.SetDataBinding(this.dataSource, value); }
+		}
+		private string dataMember;
 
 		/// <summary>The drop-down's rows are the list's rows.</summary>
 		public void SetDataBinding(object dataSource, string dataMember)
 		{
-			this.DataSource = dataSource;
-			this.DataMember = dataMember;
-			this.list = System.Windows.Forms.ListBindingHelper.GetList(dataSource, dataMember) as System.Collections.IList;
+			this.dataSource = dataSource;
+			this.dataMember = dataMember;
+			this.list = System.Windows.Forms.ListBindingHelper.GetList(dataSource, dataMember ?? string.Empty) as System.Collections.IList;
+			// Band 0 gets a column for each field of the rows.
+			if (this.list != null)
+			{
+				UltraGridBand band = this.displayLayout.Bands[0];
+				foreach (PropertyDescriptor property in System.Windows.Forms.ListBindingHelper.GetListItemProperties(this.list))
+					if (!band.Columns.Exists(property.Name))
+						band.Columns.Add(new UltraGridColumn(band, property.Name, property));
+			}
 		}
 
 		private object Field(int index, string member)

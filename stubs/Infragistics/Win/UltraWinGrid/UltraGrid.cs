@@ -52,6 +52,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public event EventHandler<BeforeCellUpdateEventArgs> BeforeCellUpdate;
 		public event EventHandler<BeforeColumnChooserDisplayedEventArgs> BeforeColumnChooserDisplayed;
 		public event CancelEventHandler BeforeEnterEditMode;
+		public event EventHandler AfterEnterEditMode;
+		public event EventHandler AfterExitEditMode;
 		public event CancelEventHandler BeforeRowDeactivate;
 		public event EventHandler<BeforeRowEditTemplateDisplayedEventArgs> BeforeRowEditTemplateDisplayed;
 		public event EventHandler<CancelableRowEventArgs> BeforeRowExpanded;
@@ -61,6 +63,12 @@ namespace Infragistics.Win.UltraWinGrid
 		public event EventHandler<BeforeSortChangeEventArgs> BeforeSortChange;
 		public event EventHandler<InitializeGroupByRowEventArgs> InitializeGroupByRow;
 		public event EventHandler<CancelablePrintEventArgs> InitializePrint;
+
+		internal void OnInitializePrint(CancelablePrintEventArgs e)
+		{
+			if (this.InitializePrint != null)
+				this.InitializePrint(this, e);
+		}
 		public event EventHandler<Infragistics.Win.UIElementEventArgs> MouseEnterElement;
 		public event EventHandler<Infragistics.Win.UIElementEventArgs> MouseLeaveElement;
 		public event EventHandler<Infragistics.Win.PropertyChangedEventArgs> PropertyChanged;
@@ -68,10 +76,22 @@ namespace Infragistics.Win.UltraWinGrid
 		public event EventHandler<ClickCellEventArgs> ClickCell;
 		public event EventHandler<DoubleClickHeaderEventArgs> DoubleClickHeader;
 		public event EventHandler<DoubleClickRowEventArgs> DoubleClickRow;
-		public event EventHandler<BeforeSummaryDialogEventArgs> BeforeSummaryDialog;
+		public event BeforeSummaryDialogEventHandler BeforeSummaryDialog;
 
-		/// <summary>The calculation manager that evaluates the grid's formulas (the stand-in only keeps it).</summary>
-		public Infragistics.Win.UltraWinCalcManager.UltraCalcManager CalcManager { get; set; }
+		/// <summary>The calculation manager that evaluates the grid's column formulas (on its ReCalc).</summary>
+		public Infragistics.Win.UltraWinCalcManager.UltraCalcManager CalcManager
+		{
+			get { return this.calcManager; }
+			set
+			{
+				this.calcManager = value;
+				if (value != null)
+					value.AddGrid(this);
+			}
+		}
+
+		private Infragistics.Win.UltraWinCalcManager.UltraCalcManager calcManager;
+		public bool SupportThemes { get; set; } = true;
 
 		/// <summary>Where the band or the layout allows row summaries, a column header shows a summary button at its right end.</summary>
 		private bool AllowsRowSummaries(UltraGridBand band)
@@ -106,6 +126,110 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
+		/// <summary>Raised when a row's changes are committed (UltraGridRow.Update).</summary>
+		public event EventHandler<RowEventArgs> AfterRowUpdate;
+
+		internal void OnAfterRowUpdate(RowEventArgs e)
+		{
+			if (this.AfterRowUpdate != null)
+				this.AfterRowUpdate(this, e);
+		}
+
+		/// <summary>
+		/// Performs the cell navigation actions: the active cell moves to the first or last cell of the grid's top rows, to the next or
+		/// previous cell of its row (on into the next or previous row at either end), or to its column's cell in the row above or below.
+		/// Returns whether the active cell moved; the stand-in performs no other action.
+		/// </summary>
+		public bool PerformAction(UltraGridAction action)
+		{
+			return this.PerformAction(action, false, false);
+		}
+
+		public bool PerformAction(UltraGridAction action, bool shift, bool control)
+		{
+			// The clipboard and undo actions work on the selected (else active) cells, then raise AfterPerformAction.
+			if (action == UltraGridAction.Copy || action == UltraGridAction.Cut || action == UltraGridAction.Paste || action == UltraGridAction.Undo || action == UltraGridAction.Redo || action == UltraGridAction.DeleteCells)
+			{
+				bool done = this.MultiCellOperations.Perform(action);
+				if (this.AfterPerformAction != null)
+					this.AfterPerformAction(this, new AfterUltraGridPerformActionEventArgs { UltraGridAction = action });
+				return done;
+			}
+			// Entering edit mode on the active cell asks BeforeEnterEditMode first; a cancel keeps the cell out of edit mode.
+			if (action == UltraGridAction.EnterEditMode)
+			{
+				CancelEventArgs enter = new CancelEventArgs();
+				if (this.activeCell != null && this.BeforeEnterEditMode != null)
+					this.BeforeEnterEditMode(this, enter);
+				bool entered = this.activeCell != null && !enter.Cancel;
+				// A cell that takes edits goes into edit mode, and AfterEnterEditMode follows.
+				if (entered && !this.activeCell.IsInEditMode && this.activeCell.EnterEditMode() && this.AfterEnterEditMode != null)
+					this.AfterEnterEditMode(this, EventArgs.Empty);
+				return entered;
+			}
+			if (action == UltraGridAction.ExitEditMode)
+			{
+				if (this.activeCell == null || !this.activeCell.IsInEditMode)
+					return false;
+				this.activeCell.ExitEditMode();
+				if (this.AfterExitEditMode != null)
+					this.AfterExitEditMode(this, EventArgs.Empty);
+				return true;
+			}
+			UltraGridCell target = null;
+			UltraGridCell cell = this.activeCell;
+			if (action == UltraGridAction.FirstCellInGrid && this.rows.Count > 0)
+				target = this.rows[0].Cells[0];
+			else if (action == UltraGridAction.LastCellInGrid && this.rows.Count > 0)
+				target = this.rows[this.rows.Count - 1].Cells[this.rows[this.rows.Count - 1].Band.Columns.Count - 1];
+			else if (cell != null)
+			{
+				int column = cell.Row.Band.Columns.IndexOf(cell.Column);
+				int lastColumn = cell.Row.Band.Columns.Count - 1;
+				UltraGridRow next = cell.Row.GetSibling(SiblingRow.Next);
+				UltraGridRow previous = cell.Row.GetSibling(SiblingRow.Previous);
+				if (action == UltraGridAction.NextCell || action == UltraGridAction.NextCellByTab)
+					target = column < lastColumn ? cell.Row.Cells[column + 1] : next == null ? null : next.Cells[0];
+				else if (action == UltraGridAction.PrevCell || action == UltraGridAction.PrevCellByTab)
+					target = column > 0 ? cell.Row.Cells[column - 1] : previous == null ? null : previous.Cells[lastColumn];
+				else if (action == UltraGridAction.AboveCell)
+					target = previous == null ? null : previous.Cells[cell.Column];
+				else if (action == UltraGridAction.BelowCell)
+					target = next == null ? null : next.Cells[cell.Column];
+			}
+			if (target == null)
+				return false;
+			this.ActiveCell = target;
+			return this.activeCell == target;
+		}
+
+		/// <summary>Raises BeforeRowExpanded for a row about to expand; false when a handler cancelled it.</summary>
+		internal bool OnBeforeRowExpandChange(UltraGridRow row, bool expanding)
+		{
+			if (!expanding || this.BeforeRowExpanded == null)
+				return true;
+			CancelableRowEventArgs e = new CancelableRowEventArgs { Row = row };
+			this.BeforeRowExpanded(this, e);
+			return !e.Cancel;
+		}
+
+		/// <summary>Raises AfterRowExpanded or AfterRowCollapsed and redraws.</summary>
+		internal void OnAfterRowExpandChange(UltraGridRow row, bool expanded)
+		{
+			EventHandler<RowEventArgs> handler = expanded ? this.AfterRowExpanded : this.AfterRowCollapsed;
+			if (handler != null)
+				handler(this, new RowEventArgs { Row = row });
+			this.Invalidate();
+		}
+
+		/// <summary>The first or last top row (null when there are none).</summary>
+		public UltraGridRow GetRow(ChildRow child)
+		{
+			if (this.rows.Count == 0)
+				return null;
+			return this.rows[child == ChildRow.First ? 0 : this.rows.Count - 1];
+		}
+
 		internal void OnAfterCellUpdate(CellEventArgs e)
 		{
 			if (this.AfterCellUpdate != null)
@@ -117,11 +241,16 @@ namespace Infragistics.Win.UltraWinGrid
 		private string dataMember = string.Empty;
 
 		public DefaultableBoolean UseFlatMode { get; set; }
-		public DefaultableBoolean UseOsThemes { get; set; }
 		public TextRenderingMode TextRenderingMode { get; set; }
 		public IUIElementDrawFilter DrawFilter { get; set; }
+		/// <summary>Asked before and after the grid's header elements get their children (a caption text element).</summary>
+		public IUIElementCreationFilter CreationFilter { get; set; }
+		public AlphaBlendMode AlphaBlendMode { get; set; }
 
-		public RowScrollRegion ActiveRowScrollRegion { get; } = new RowScrollRegion();
+		public RowScrollRegion ActiveRowScrollRegion { get { return this.activeRowScrollRegion ?? (this.activeRowScrollRegion = new RowScrollRegion { Layout = this.DisplayLayout }); } }
+		private RowScrollRegion activeRowScrollRegion;
+		public ColScrollRegion ActiveColScrollRegion { get { return this.activeColScrollRegion ?? (this.activeColScrollRegion = new ColScrollRegion { Grid = this }); } }
+		private ColScrollRegion activeColScrollRegion;
 
 		public Selected Selected
 		{
@@ -335,6 +464,64 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
+		private MultiCellOperationManager multiCellOperations;
+
+		private MultiCellOperationManager MultiCellOperations
+		{
+			get { return this.multiCellOperations ?? (this.multiCellOperations = new MultiCellOperationManager(this)); }
+		}
+
+		public GridKeyActionMappings KeyActionMappings { get; } = new GridKeyActionMappings();
+
+		/// <summary>The state bits the key action mappings test (active cell, selected cells, undo/redo, clipboard text).</summary>
+		public long CurrentState
+		{
+			get
+			{
+				UltraGridState state = UltraGridState.None;
+				if (this.ActiveCell != null)
+					state |= UltraGridState.Cell;
+				if (this.Selected.Cells.Count > 0)
+					state |= UltraGridState.CellsSelected;
+				if (this.multiCellOperations != null && this.multiCellOperations.CanUndo)
+					state |= UltraGridState.CanUndo;
+				if (this.multiCellOperations != null && this.multiCellOperations.CanRedo)
+					state |= UltraGridState.CanRedo;
+				if (Clipboard.ContainsText())
+					state |= UltraGridState.ClipboardHasText;
+				return (long)state;
+			}
+		}
+
+		private int updateCount;
+
+		/// <summary>Holds off painting until the matching EndUpdate.</summary>
+		public void BeginUpdate()
+		{
+			this.updateCount++;
+		}
+
+		/// <summary>Ends an update; the last one repaints the grid.</summary>
+		public void EndUpdate()
+		{
+			if (this.updateCount > 0)
+				this.updateCount--;
+			if (this.updateCount == 0)
+				this.Invalidate();
+		}
+
+		/// <summary>Raises PropertyChanged for a change of a setting of the grid's layout.</summary>
+		internal void OnPropertyChanged(Infragistics.Shared.PropChangeInfo changeInfo)
+		{
+			if (this.PropertyChanged != null)
+				this.PropertyChanged(this, new Infragistics.Win.PropertyChangedEventArgs(changeInfo));
+		}
+
+		internal void OnMultiCellOperationError(Exception exception, MultiCellOperationErrorInfo info)
+		{
+			this.OnError(new ErrorEventArgs(exception, info));
+		}
+
 		internal void OnError(ErrorEventArgs e)
 		{
 			if (this.Error != null)
@@ -389,7 +576,10 @@ namespace Infragistics.Win.UltraWinGrid
 			if (this.list != null)
 			{
 				ITypedList typedList = this.list as ITypedList;
-				band.Key = typedList != null ? typedList.GetListName(null) : ListBindingHelper.GetListName(this.list, null);
+				string listName = typedList != null ? typedList.GetListName(null) : ListBindingHelper.GetListName(this.list, null);
+				// A list with no name leaves the band the key it has (the designer's band key).
+				if (!string.IsNullOrEmpty(listName) || band.Key == null)
+					band.Key = listName;
 				this.AddColumns(band, null);
 				if (this.list is IBindingList)
 					((IBindingList)this.list).ListChanged += this.OnListChanged;
@@ -409,6 +599,19 @@ namespace Infragistics.Win.UltraWinGrid
 		public event AfterHeaderExitEditModeEventHandler AfterHeaderExitEditMode;
 
 		private System.Windows.Forms.TextBox headerEditBox;
+
+		/// <summary>The schema last enforced (the stand-in keeps it; it validates no cell values against it).</summary>
+		private System.Xml.Schema.XmlSchema xsdConstraints;
+
+		public void EnforceXsdConstraints(System.IO.Stream schemaStream)
+		{
+			this.xsdConstraints = System.Xml.Schema.XmlSchema.Read(schemaStream, null);
+		}
+
+		public void ClearXsdConstraints()
+		{
+			this.xsdConstraints = null;
+		}
 
 		/// <summary>Puts the header into edit mode: a plain text box over the grid holds its caption; Enter or leaving the box keeps the typed caption, Escape drops it, and the layout then raises AfterHeaderExitEditMode.</summary>
 		public void EditHeader(HeaderBase header)
@@ -592,10 +795,10 @@ namespace Infragistics.Win.UltraWinGrid
 		// follow it, indented by band), its shown cells side by side sharing the width; a line of
 		// column captions above the rows of a band that shows column headers. The mouse wheel
 		// scrolls.
-		private const int BandIndent = 16;
+		internal const int BandIndent = 16;
 		private int scrollOffset;
 
-		private int LineHeight
+		internal int LineHeight
 		{
 			get { return this.Font.Height + 6; }
 		}
@@ -650,6 +853,44 @@ namespace Infragistics.Win.UltraWinGrid
 		private SelectType GetSelectTypeCell(UltraGridBand band)
 		{
 			return band.Override.SelectTypeCell != SelectType.None ? band.Override.SelectTypeCell : this.displayLayout.Override.SelectTypeCell;
+		}
+
+		/// <summary>The rows in view with their bounds and the bounds of their shown cells (the row and cell elements of the grid's element).</summary>
+		internal List<KeyValuePair<UltraGridRow, List<KeyValuePair<UltraGridColumn, Rectangle>>>> GetShownRowBounds()
+		{
+			List<KeyValuePair<UltraGridRow, List<KeyValuePair<UltraGridColumn, Rectangle>>>> shown = new List<KeyValuePair<UltraGridRow, List<KeyValuePair<UltraGridColumn, Rectangle>>>>();
+			List<object> lines = this.GetLines();
+			for (int i = 0; i < lines.Count; i++)
+			{
+				int y = i * this.LineHeight - this.scrollOffset;
+				UltraGridRow row = lines[i] as UltraGridRow;
+				if (row == null || y + this.LineHeight < 0 || y > this.ClientSize.Height)
+					continue;
+				shown.Add(new KeyValuePair<UltraGridRow, List<KeyValuePair<UltraGridColumn, Rectangle>>>(row, this.GetCellBounds(row.Band, y)));
+			}
+			return shown;
+		}
+
+		/// <summary>The bounds of the shown row (its line across the grid), or null when it is not shown.</summary>
+		internal Rectangle? GetRowRect(UltraGridRow row)
+		{
+			int index = this.GetLines().IndexOf(row);
+			if (index < 0)
+				return null;
+			return new Rectangle(row.Band.Depth * BandIndent, index * this.LineHeight - this.scrollOffset, this.ClientSize.Width - row.Band.Depth * BandIndent, this.LineHeight);
+		}
+
+		/// <summary>The bounds of the shown cell, or null when its row is not shown.</summary>
+		internal Rectangle? GetCellRect(UltraGridCell cell)
+		{
+			List<object> lines = this.GetLines();
+			int index = lines.IndexOf(cell.Row);
+			if (index < 0)
+				return null;
+			foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(cell.Row.Band, index * this.LineHeight - this.scrollOffset))
+				if (bounds.Key == cell.Column)
+					return bounds.Value;
+			return null;
 		}
 
 		/// <summary>The shown cell at the point, or null.</summary>
@@ -758,12 +999,33 @@ namespace Infragistics.Win.UltraWinGrid
 				if (row != null)
 					e.Graphics.DrawLine(SystemPens.ControlLight, band.Depth * BandIndent, y + this.LineHeight - 1, this.ClientSize.Width, y + this.LineHeight - 1);
 			}
+			this.DrawDataAreaFilter(e.Graphics);
+		}
+
+		/// <summary>A draw filter that asks for the data area's element (rows and columns region) draws after it.</summary>
+		private void DrawDataAreaFilter(Graphics graphics)
+		{
+			if (this.DrawFilter == null)
+				return;
+			RowColRegionIntersectionUIElement element = new RowColRegionIntersectionUIElement(this.displayLayout.UIElement);
+			element.Rect = this.ClientRectangle;
+			UIElementDrawParams drawParams = new UIElementDrawParams { Graphics = graphics, Element = element, ElementDrawingRect = element.Rect };
+			if ((this.DrawFilter.GetPhasesToFilter(ref drawParams) & DrawPhase.AfterDrawElement) != 0)
+				this.DrawFilter.DrawElement(DrawPhase.AfterDrawElement, ref drawParams);
 		}
 
 		/// <summary>A left press on a cell makes its row and the cell active, selects the cell where its band selects single cells, or its row where the layout's click selects single rows (raising BeforeSelectChange, whose cancel keeps the selection, then AfterSelectChange) and raises ClickCellButton for a button column; a left press on a column header goes to OnHeaderMouseDown.</summary>
 		protected override void OnMouseDown(MouseEventArgs e)
 		{
 			this.Focus();
+			// A left press on a button element (e.g. a check box a creation filter put in a header) is its click.
+			ButtonUIElementBase button = e.Button == MouseButtons.Left ? this.displayLayout.UIElement.ElementFromPoint(e.Location) as ButtonUIElementBase : null;
+			if (button != null)
+			{
+				button.OnClick();
+				this.Invalidate();
+				return;
+			}
 			UltraGridCell cell = e.Button == MouseButtons.Left ? this.GetCellFromPoint(e.Location) : null;
 			if (cell != null)
 			{
@@ -808,5 +1070,33 @@ namespace Infragistics.Win.UltraWinGrid
 			base.OnResize(e);
 			this.Invalidate();
 		}
+		/// <summary>Raises BeforeColumnChooserDisplayed with a column chooser dialog for this grid and shows the dialog unless a handler cancelled (what the row selector header's chooser button does).</summary>
+		public void ShowColumnChooser()
+		{
+			ColumnChooserDialog dialog = new ColumnChooserDialog();
+			dialog.ColumnChooserControl.SourceGrid = this;
+			BeforeColumnChooserDisplayedEventArgs e = new BeforeColumnChooserDisplayedEventArgs { Dialog = dialog };
+			if (this.BeforeColumnChooserDisplayed != null)
+				this.BeforeColumnChooserDisplayed(this, e);
+			if (e.Cancel)
+			{
+				dialog.Dispose();
+				return;
+			}
+			dialog.Owner = this.FindForm();
+			dialog.Show();
+		}
+		/// <summary>Raises InitializeRow again for a row whose cells changed.</summary>
+		internal void ReinitializeRow(UltraGridRow row)
+		{
+			if (this.InitializeRow != null)
+				this.InitializeRow(this, new InitializeRowEventArgs(row, true));
+		}
+		/// <summary>Puts the layout's grid-wide settings back to their defaults (the stand-in resets the layout's Override).</summary>
+		public void ResetDisplayLayout()
+		{
+			this.displayLayout.Override.Reset();
+		}
+		public LayoutsCollection Layouts { get; } = new LayoutsCollection();
 	}
 }

@@ -15,6 +15,12 @@ namespace Infragistics.Win.UltraWinGrid
 		ExitEditMode,
 		NextCellByTab,
 		PrevCellByTab,
-		ToggleRowExpansion
+		ToggleRowExpansion,
+		FirstCellInGrid,
+		LastCellInGrid,
+		NextCell,
+		PrevCell,
+		AboveCell,
+		BelowCell
 	}
 }

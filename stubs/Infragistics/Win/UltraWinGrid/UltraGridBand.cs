@@ -3,6 +3,10 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class UltraGridBand
 	{
+		public bool Expandable { get; set; } = true;
+		public int LevelCount { get; set; } = 1;
+		public int AutoPreviewMaxLines { get; set; }
+		public int ColHeaderLines { get; set; } = 1;
 		private readonly ColumnsCollection columns = new ColumnsCollection();
 
 		public UltraGridBand()
@@ -33,7 +37,7 @@ namespace Infragistics.Win.UltraWinGrid
 		public int Indentation { get; set; }
 		public SortedColumnsCollection SortedColumns { get { return this.sortedColumns ?? (this.sortedColumns = new SortedColumnsCollection(this)); } }
 		private SortedColumnsCollection sortedColumns;
-		internal UltraGridBand ParentBand { get; set; }
+		public UltraGridBand ParentBand { get; internal set; }
 		/// <summary>For a child band: the parent list object's field that holds this band's list.</summary>
 		internal System.ComponentModel.PropertyDescriptor ChildProperty { get; set; }
 
@@ -181,6 +185,74 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		/// <summary>Whether any band of the layout is a child of this one (visible ones only when asked).</summary>
+		/// <summary>
+		/// Adds a row to this band under the grid's active row (or the active row's ancestor in the parent band;
+		/// band 0 adds to the grid's rows) and makes it the active row. Null when there is no such parent row.
+		/// </summary>
+		public UltraGridRow AddNew()
+		{
+			UltraGrid grid = this.Layout == null ? null : this.Layout.Grid;
+			if (grid == null)
+				return null;
+			RowsCollection rows = null;
+			if (this.ParentBand == null)
+				rows = grid.Rows;
+			else
+				for (UltraGridRow parent = grid.ActiveRow; parent != null && rows == null; parent = parent.ParentRow)
+					if (parent.Band == this.ParentBand)
+						foreach (RowsCollection childRows in parent.ChildRowsCollections)
+							if (childRows.Band == this)
+							{
+								// The parent opens to show the new row.
+								parent.Expanded = true;
+								rows = childRows;
+							}
+			UltraGridRow row = rows == null ? null : rows.AddNewRow();
+			if (row != null)
+				grid.ActiveRow = row;
+			return row;
+		}
+
+		private int visiblePosition = -1;
+
+		/// <summary>The band's place among its sibling bands (by default its place in the bands collection); a change raises the grid's PropertyChanged.</summary>
+		public int VisiblePosition
+		{
+			get
+			{
+				if (this.visiblePosition >= 0 || this.Layout == null)
+					return System.Math.Max(this.visiblePosition, 0);
+				int position = 0;
+				foreach (UltraGridBand band in this.Layout.Bands)
+				{
+					if (band == this)
+						break;
+					if (band.ParentBand == this.ParentBand)
+						position++;
+				}
+				return position;
+			}
+			set
+			{
+				this.visiblePosition = value;
+				this.OnVisiblePositionChanged();
+			}
+		}
+
+		/// <summary>Puts the band back at its default place.</summary>
+		public void ResetVisiblePosition()
+		{
+			this.visiblePosition = -1;
+			this.OnVisiblePositionChanged();
+		}
+
+		private void OnVisiblePositionChanged()
+		{
+			UltraGrid grid = this.Layout == null ? null : this.Layout.Grid;
+			if (grid != null)
+				grid.OnPropertyChanged(new Infragistics.Shared.PropChangeInfo(this, PropertyIds.VisiblePosition));
+		}
+
 		public bool HasChildBands(bool excludeHiddenBands)
 		{
 			foreach (UltraGridBand band in this.Layout.Bands)
@@ -202,5 +274,9 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 			context.UnresolvedProps = flags;
 		}
+		public string AddButtonCaption { get; set; }
+		public string SpecialRowPromptField { get; set; }
+		public ColumnFiltersCollection ColumnFilters { get { return this.columnFilters ?? (this.columnFilters = new ColumnFiltersCollection(this)); } }
+		private ColumnFiltersCollection columnFilters;
 	}
 }

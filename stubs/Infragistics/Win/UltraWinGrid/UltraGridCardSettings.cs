@@ -3,10 +3,15 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class UltraGridCardSettings
 	{
+		public int MaxCardAreaRows { get; set; }
+		public int MaxCardAreaCols { get; set; }
 		public CardStyle Style { get; set; }
 		public CardScrollbars CardScrollbars { get; set; }
 		public int LabelWidth { get; set; }
 		public int Width { get; set; }
+		public bool AutoFit { get; set; }
+		public bool AllowLabelSizing { get; set; } = true;
+		public bool ShowCaption { get; set; } = true;
 
 		/// <summary>Puts every setting back to its default.</summary>
 		public void Reset()

@@ -14,6 +14,16 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		public UltraGridRow Row { get; private set; }
+
+		/// <summary>The cell's element where the grid shows it (null when its row is not shown).</summary>
+		public UIElement GetUIElement(RowScrollRegion rowScrollRegion, ColScrollRegion colScrollRegion)
+		{
+			UltraGrid grid = this.Row.Grid;
+			System.Drawing.Rectangle? rect = grid == null ? null : grid.GetCellRect(this);
+			if (rect == null)
+				return null;
+			return new CellUIElement(grid.DisplayLayout.UIElement, this) { Rect = rect.Value };
+		}
 		public UltraGridColumn Column { get; private set; }
 		public Activation Activation { get; set; }
 
@@ -50,6 +60,12 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		/// <summary>The display text of the column's value list item for the value (or of the item of its editor control: combo editor, option set), else the value as text.</summary>
+		/// <summary>The cell's text; the stand-in applies no input mask, so every mode gives the displayed text.</summary>
+		public string GetText(Infragistics.Win.UltraWinMaskedEdit.MaskMode maskMode)
+		{
+			return this.Text;
+		}
+
 		public string Text
 		{
 			get
@@ -90,6 +106,11 @@ namespace Infragistics.Win.UltraWinGrid
 				return false;
 			this.IsInEditMode = true;
 			return true;
+		}
+
+		internal void ExitEditMode()
+		{
+			this.IsInEditMode = false;
 		}
 
 		public Appearance Appearance { get { return this.appearance ?? (this.appearance = new Appearance()); } set { this.appearance = value; } }

@@ -5,6 +5,7 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class UltraGridColumn : Infragistics.Win.CalcEngine.IFormulaProvider
 	{
+		public DefaultableBoolean AllowRowFiltering { get; set; }
 		private readonly ColumnHeader header = new ColumnHeader();
 
 		internal UltraGridColumn(UltraGridBand band, string key, PropertyDescriptor property)
@@ -67,15 +68,16 @@ namespace Infragistics.Win.UltraWinGrid
 		public int MaxWidth { get; set; }
 		public System.ComponentModel.Component EditorComponent { get; set; }
 
-		/// <summary>The items of the column's editor control when it has a list (combo editor, option set), else null.</summary>
+		/// <summary>The items of the column's editor component or control when it has a list (combo editor, option set), else null.</summary>
 		internal ValueListItemsCollection EditorComponentItems
 		{
 			get
 			{
-				UltraWinEditors.UltraComboEditor combo = this.EditorComponent as UltraWinEditors.UltraComboEditor;
+				System.ComponentModel.Component editorComponent = this.EditorComponent ?? this.EditorControl;
+				UltraWinEditors.UltraComboEditor combo = editorComponent as UltraWinEditors.UltraComboEditor;
 				if (combo != null)
 					return combo.Items;
-				UltraWinEditors.UltraOptionSet optionSet = this.EditorComponent as UltraWinEditors.UltraOptionSet;
+				UltraWinEditors.UltraOptionSet optionSet = editorComponent as UltraWinEditors.UltraOptionSet;
 				return optionSet != null ? optionSet.Items : null;
 			}
 		}
@@ -102,10 +104,20 @@ namespace Infragistics.Win.UltraWinGrid
 
 		public Appearance CellAppearance { get { return this.cellAppearance ?? (this.cellAppearance = new Appearance()); } set { this.cellAppearance = value; } }
 		private Appearance cellAppearance;
-		public EmbeddableEditorBase Editor { get; set; }
+		/// <summary>The editor set, else the column's resolved editor.</summary>
+		public EmbeddableEditorBase Editor { get { return this.editor ?? this.EditorResolved; } set { this.editor = value; } }
+		private EmbeddableEditorBase editor;
 		public string Formula { get; set; }
+		public object MinValue { get; set; }
+		public object MaxValue { get; set; }
+		public object MinValueExclusive { get; set; }
 		public Activation CellActivation { get; set; }
 		public string Format { get; set; }
+		public short ColSpan { get; set; }
+		/// <summary>The spell checker checking the column's cells (null for none).</summary>
+		public Infragistics.Win.UltraWinSpellChecker.UltraSpellChecker SpellChecker { get; set; }
+		public AllowRowSummaries AllowRowSummaries { get; set; }
+		public IValueAppearance ValueBasedAppearance { get; set; }
 		public string NullText { get; set; }
 
 		/// <summary>The value a new row's cell starts with.</summary>
@@ -161,9 +173,9 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			get
 			{
-				if (this.Editor != null)
-					return this.Editor;
-				bool isBool = this.Property != null && (this.Property.PropertyType == typeof(bool) || this.Property.PropertyType == typeof(bool?));
+				if (this.editor != null)
+					return this.editor;
+				bool isBool = (this.Property != null && (this.Property.PropertyType == typeof(bool) || this.Property.PropertyType == typeof(bool?))) || this.Style == ColumnStyle.CheckBox || this.Style == ColumnStyle.TriStateCheckBox;
 				return this.defaultEditor ?? (this.defaultEditor = isBool ? (EmbeddableEditorBase)new CheckEditor() : new EditorWithText());
 			}
 		}
@@ -191,5 +203,53 @@ namespace Infragistics.Win.UltraWinGrid
 				return formattable.ToString(this.Format, null);
 			return value.ToString();
 		}
+		public ExcludeFromColumnChooser ExcludeFromColumnChooser { get; set; }
+		public string ColumnChooserCaption { get; set; }
+		/// <summary>
+		/// Checks or unchecks the column's cells in the rows (null: in all the grid's rows of the column's band), as its header check box
+		/// does: a check box column takes true or false, through the editor's data filter (owner side of a check state) when it has one;
+		/// each changed row is initialized again (InitializeRow).
+		/// </summary>
+		public void SetHeaderCheckedState(RowsCollection rows, bool check)
+		{
+			UltraGrid grid = this.Band == null || this.Band.Layout == null ? null : this.Band.Layout.Grid;
+			if (grid == null)
+				return;
+			object value = check;
+			IEditorDataFilter filter = this.Editor == null ? null : this.Editor.DataFilter;
+			if (filter != null)
+			{
+				EditorDataFilterConvertArgs args = new EditorDataFilterConvertArgs { Direction = ConversionDirection.EditorToOwner, Value = check ? System.Windows.Forms.CheckState.Checked : System.Windows.Forms.CheckState.Unchecked };
+				object converted = filter.Convert(args);
+				if (args.Handled)
+					value = converted;
+			}
+			System.Collections.Generic.List<UltraGridRow> targets = new System.Collections.Generic.List<UltraGridRow>();
+			if (rows != null)
+				targets.AddRange(rows);
+			else
+				CollectRows(grid.Rows, this.Band, targets);
+			foreach (UltraGridRow row in targets)
+			{
+				if (row.Band != this.Band)
+					continue;
+				row.Cells[this].Value = value;
+				grid.ReinitializeRow(row);
+			}
+		}
+
+		private static void CollectRows(RowsCollection rows, UltraGridBand band, System.Collections.Generic.List<UltraGridRow> found)
+		{
+			foreach (UltraGridRow row in rows)
+			{
+				if (row.Band == band)
+					found.Add(row);
+				else
+					foreach (RowsCollection childRows in row.ChildRowsCollections)
+						CollectRows(childRows, band, found);
+			}
+		}
+		public string MaskInput { get; set; }
+		public Infragistics.Win.UltraWinMaskedEdit.MaskMode MaskDataMode { get; set; }
 	}
 }

@@ -7,7 +7,11 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			this.Band = band;
 			this.Header = new GroupHeader(this);
+			this.Columns = new GroupColumnsCollection(this);
 		}
+
+		/// <summary>The band's columns shown under this group.</summary>
+		public GroupColumnsCollection Columns { get; private set; }
 
 		public UltraGridBand Band { get; private set; }
 		public GroupHeader Header { get; private set; }

@@ -9,6 +9,8 @@ namespace Infragistics.Win.UltraWinGrid
 	/// <summary>The stand-in piece of the layout; 308_InfragisticsWin holds the other piece.</summary>
 	public partial class UltraGridLayout : Infragistics.Shared.KeyedSubObjectBase, ICloneable, ISelectionStrategyProvider, ISerializable, IImageListProvider, Infragistics.Win.ISupportPresets
 	{
+		public AllowCardPrinting AllowCardPrinting { get; set; }
+		public LoadStyle LoadStyle { get; set; }
 		private readonly BandsCollection bands = new BandsCollection();
 		private readonly ValueListsCollection valueLists = new ValueListsCollection();
 		private readonly UltraGridOverride @override = new UltraGridOverride();
@@ -16,11 +18,45 @@ namespace Infragistics.Win.UltraWinGrid
 		public UltraGridLayout()
 		{
 			this.bands.Layout = this;
+			this.@override.Layout = this;
 			this.bands.Add(new UltraGridBand());
 		}
 
 		public AutoFitStyle AutoFitStyle { get; set; }
+
+		/// <summary>The older switch for AutoFitStyle: true resizes all columns to fit.</summary>
+		public bool AutoFitColumns
+		{
+			get { return this.AutoFitStyle == AutoFitStyle.ResizeAllColumns; }
+			set { this.AutoFitStyle = value ? AutoFitStyle.ResizeAllColumns : AutoFitStyle.None; }
+		}
 		public BandExpansionIndicators BandExpansionIndicators { get; set; }
+
+		/// <summary>The bands in display order: each band before its child bands, sibling bands by visible position.</summary>
+		public UltraGridBand[] SortedBands
+		{
+			get
+			{
+				System.Collections.Generic.List<UltraGridBand> sorted = new System.Collections.Generic.List<UltraGridBand>();
+				this.AddSortedBands(null, sorted);
+				return sorted.ToArray();
+			}
+		}
+
+		private void AddSortedBands(UltraGridBand parent, System.Collections.Generic.List<UltraGridBand> sorted)
+		{
+			System.Collections.Generic.List<UltraGridBand> children = new System.Collections.Generic.List<UltraGridBand>();
+			foreach (UltraGridBand band in this.bands)
+				if (band.ParentBand == parent)
+					children.Add(band);
+			// A stable sort: siblings of the same position keep the collection's order.
+			children = System.Linq.Enumerable.ToList(System.Linq.Enumerable.OrderBy(children, b => b.VisiblePosition));
+			foreach (UltraGridBand band in children)
+			{
+				sorted.Add(band);
+				this.AddSortedBands(band, sorted);
+			}
+		}
 
 		public BandsCollection Bands
 		{
@@ -44,10 +80,12 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		public Appearance Appearance { get; set; } = new Appearance();
+		public AppearancesCollection Appearances { get; } = new AppearancesCollection();
 		public Appearance CaptionAppearance { get; set; } = new Appearance();
 		public UIElementBorderStyle BorderStyle { get; set; }
 		public DefaultableBoolean CaptionVisible { get; set; }
 		public GroupByBox GroupByBox { get; } = new GroupByBox();
+		public EmptyRowSettings EmptyRowSettings { get; } = new EmptyRowSettings();
 		public int MaxColScrollRegions { get; set; }
 		public int MaxRowScrollRegions { get; set; }
 		public bool UseFixedHeaders { get; set; }
@@ -59,7 +97,7 @@ namespace Infragistics.Win.UltraWinGrid
 		public Infragistics.Win.UltraWinScrollBar.ScrollBarLook ScrollBarLook { get; set; } = new Infragistics.Win.UltraWinScrollBar.ScrollBarLook();
 		/// <summary>The rows of the grid this layout belongs to.</summary>
 		public RowsCollection Rows { get { return this.Grid.Rows; } }
-		internal UltraGrid Grid { get { return this.grid as UltraGrid; } set { this.grid = value; } }
+		public UltraGrid Grid { get { return this.grid as UltraGrid; } set { this.grid = value; } }
 		/// <summary>The grid or drop-down the layout belongs to.</summary>
 		internal UltraGridBase grid;
 		/// <summary>A plain stand-in: columns keep their widths.</summary>
@@ -155,10 +193,13 @@ namespace Infragistics.Win.UltraWinGrid
 			return DrawUtility.CalculateBorderWidths(borderStyle).Left;
 		}
 
-		/// <summary>Writes the layout's settings to the stream as XML: the auto-fit style and, per band, each column's width, hidden state and position.</summary>
+		/// <summary>Writes the layout's settings to the stream as XML: the auto-fit style, the row connector style, the override's cell padding, cell spacing, row sizing and cell click action and, per band, each column's width, hidden state and position.</summary>
 		public void Save(System.IO.Stream stream)
 		{
-			System.Xml.Linq.XElement root = new System.Xml.Linq.XElement("Layout", new System.Xml.Linq.XAttribute("AutoFitStyle", this.AutoFitStyle));
+			System.Xml.Linq.XElement root = new System.Xml.Linq.XElement("Layout", new System.Xml.Linq.XAttribute("AutoFitStyle", this.AutoFitStyle),
+				new System.Xml.Linq.XAttribute("RowConnectorStyle", this.RowConnectorStyle), new System.Xml.Linq.XAttribute("CellPadding", this.Override.CellPadding),
+				new System.Xml.Linq.XAttribute("CellSpacing", this.Override.CellSpacing), new System.Xml.Linq.XAttribute("RowSizing", this.Override.RowSizing),
+				new System.Xml.Linq.XAttribute("CellClickAction", this.Override.CellClickAction));
 			foreach (UltraGridBand band in this.bands)
 			{
 				System.Xml.Linq.XElement bandElement = new System.Xml.Linq.XElement("Band", new System.Xml.Linq.XAttribute("Key", band.Key ?? string.Empty));
@@ -171,11 +212,32 @@ namespace Infragistics.Win.UltraWinGrid
 			new System.Xml.Linq.XDocument(root).Save(stream);
 		}
 
+		/// <summary>Saves the layout (the stand-in always writes every category it keeps).</summary>
+		public void Save(System.IO.Stream stream, PropertyCategories propertyCategories)
+		{
+			this.Save(stream);
+		}
+
+		/// <summary>Loads the layout (the stand-in always reads every category it keeps).</summary>
+		public void Load(System.IO.Stream stream, PropertyCategories propertyCategories)
+		{
+			this.Load(stream);
+		}
+
 		/// <summary>Reads what Save wrote and applies it to the bands and columns of the same keys.</summary>
 		public void Load(System.IO.Stream stream)
 		{
 			System.Xml.Linq.XElement root = System.Xml.Linq.XDocument.Load(stream).Root;
 			this.AutoFitStyle = (AutoFitStyle)Enum.Parse(typeof(AutoFitStyle), (string)root.Attribute("AutoFitStyle"));
+			// The general settings (a layout saved without them keeps its own).
+			if (root.Attribute("RowConnectorStyle") != null)
+			{
+				this.RowConnectorStyle = (RowConnectorStyle)Enum.Parse(typeof(RowConnectorStyle), (string)root.Attribute("RowConnectorStyle"));
+				this.Override.CellPadding = (int)root.Attribute("CellPadding");
+				this.Override.CellSpacing = (int)root.Attribute("CellSpacing");
+				this.Override.RowSizing = (RowSizing)Enum.Parse(typeof(RowSizing), (string)root.Attribute("RowSizing"));
+				this.Override.CellClickAction = (CellClickAction)Enum.Parse(typeof(CellClickAction), (string)root.Attribute("CellClickAction"));
+			}
 			foreach (System.Xml.Linq.XElement bandElement in root.Elements("Band"))
 				foreach (UltraGridBand band in this.bands)
 				{
@@ -203,6 +265,21 @@ namespace Infragistics.Win.UltraWinGrid
 		void ISerializable.GetObjectData(SerializationInfo info, StreamingContext context)
 		{
 			info.AddValue("Key", this.Key);
+		}
+		public Appearance NoDataSourceMessageAppearance { get; set; } = new Appearance();
+		public DefaultableBoolean NoDataSourceMessageEnabled { get; set; }
+		public string NoDataSourceMessageText { get; set; }
+		public AddNewBox AddNewBox { get; } = new AddNewBox();
+		public ColScrollRegionsCollection ColScrollRegions { get { return this.colScrollRegions ?? (this.colScrollRegions = new ColScrollRegionsCollection(this.Grid != null ? this.Grid.ActiveColScrollRegion : new ColScrollRegion())); } }
+		private ColScrollRegionsCollection colScrollRegions;
+		/// <summary>Takes the settings of the layout's Override (each settable value) from the other layout.</summary>
+		public void Load(UltraGridLayout layout, PropertyCategories propertyCategories)
+		{
+			if (layout == null || layout.Override == this.Override)
+				return;
+			foreach (System.Reflection.PropertyInfo property in typeof(UltraGridOverride).GetProperties())
+				if (property.CanRead && property.CanWrite && property.GetIndexParameters().Length == 0)
+					property.SetValue(this.Override, property.GetValue(layout.Override, null), null);
 		}
 	}
 }

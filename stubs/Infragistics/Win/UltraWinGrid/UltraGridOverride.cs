@@ -3,8 +3,56 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class UltraGridOverride
 	{
+		public MergedCellStyle MergedCellStyle { get; set; }
+		public MergedCellContentArea MergedCellContentArea { get; set; }
+		public Appearance MergedCellAppearance { get; set; } = new Appearance();
+		public Appearance FixedHeaderAppearance { get; set; } = new Appearance();
+		public Appearance FixedCellAppearance { get; set; } = new Appearance();
+		public System.Drawing.Color FixedCellSeparatorColor { get; set; }
+		public FixedHeaderIndicator FixedHeaderIndicator { get; set; }
+		public TextOrientationInfo ColumnHeaderTextOrientation { get; set; }
+		public TextOrientationInfo GroupHeaderTextOrientation { get; set; }
+		public string NullText { get; set; }
+		public RowFilterAction RowFilterAction { get; set; }
+		public RowEditTemplateUIType RowEditTemplateUIType { get; set; }
+		/// <summary>The layout whose grid hears of changes to the header check box settings (set by the layout).</summary>
+		internal UltraGridLayout Layout { get; set; }
+
+		private HeaderCheckBoxVisibility headerCheckBoxVisibility;
+		private HeaderCheckBoxAlignment headerCheckBoxAlignment;
+		private HeaderCheckBoxSynchronization headerCheckBoxSynchronization;
+
+		/// <summary>A change raises the grid's PropertyChanged (id HeaderCheckBoxVisibility).</summary>
+		public HeaderCheckBoxVisibility HeaderCheckBoxVisibility
+		{
+			get { return this.headerCheckBoxVisibility; }
+			set { if (this.headerCheckBoxVisibility != value) { this.headerCheckBoxVisibility = value; this.NotifyChanged(PropertyIds.HeaderCheckBoxVisibility); } }
+		}
+
+		public HeaderCheckBoxAlignment HeaderCheckBoxAlignment
+		{
+			get { return this.headerCheckBoxAlignment; }
+			set { if (this.headerCheckBoxAlignment != value) { this.headerCheckBoxAlignment = value; this.NotifyChanged(PropertyIds.HeaderCheckBoxAlignment); } }
+		}
+
+		public HeaderCheckBoxSynchronization HeaderCheckBoxSynchronization
+		{
+			get { return this.headerCheckBoxSynchronization; }
+			set { if (this.headerCheckBoxSynchronization != value) { this.headerCheckBoxSynchronization = value; this.NotifyChanged(PropertyIds.HeaderCheckBoxSynchronization); } }
+		}
+
+		private void NotifyChanged(PropertyIds id)
+		{
+			if (this.Layout != null && this.Layout.Grid != null)
+				this.Layout.Grid.OnPropertyChanged(new Infragistics.Shared.PropChangeInfo(this, id));
+		}
+		public AllowColSwapping AllowColSwapping { get; set; }
+		public FixedRowIndicator FixedRowIndicator { get; set; }
+		public int DefaultColWidth { get; set; }
+		public AllowMultiCellOperation AllowMultiCellOperations { get; set; }
 		public AllowAddNew AllowAddNew { get; set; }
 		public DefaultableBoolean AllowUpdate { get; set; }
+		public DefaultableBoolean AllowGroupCollapsing { get; set; }
 		public SelectType SelectTypeCell { get; set; }
 
 		public Appearance ActiveCellAppearance { get; set; } = new Appearance();
@@ -13,6 +61,7 @@ namespace Infragistics.Win.UltraWinGrid
 		public UIElementBorderStyle BorderStyleRow { get; set; }
 		public Appearance CardAreaAppearance { get; set; } = new Appearance();
 		public Appearance CellAppearance { get; set; } = new Appearance();
+		public Appearance SummaryValueAppearance { get; set; } = new Appearance();
 		public CellClickAction CellClickAction { get; set; }
 		public int CellPadding { get; set; }
 		public int MinRowHeight { get; set; }
@@ -24,10 +73,21 @@ namespace Infragistics.Win.UltraWinGrid
 		public AllowHeaderEditing AllowEditingColumnHeaders { get; set; }
 		public AllowHeaderEditing AllowEditingGroupHeaders { get; set; }
 		public HeaderClickAction HeaderClickAction { get; set; }
+		public SortDirection InitialSortDirection { get; set; }
 		public HeaderStyle HeaderStyle { get; set; }
 		public Appearance RowAppearance { get; set; } = new Appearance();
+		/// <summary>Made on first use (also again after being set to null, which resets it).</summary>
+		public Appearance RowAlternateAppearance
+		{
+			get { return this.rowAlternateAppearance ?? (this.rowAlternateAppearance = new Appearance()); }
+			set { this.rowAlternateAppearance = value; }
+		}
+		private Appearance rowAlternateAppearance;
+		public int RowSpacingAfter { get; set; }
+		public int RowSpacingBefore { get; set; }
 		public DefaultableBoolean RowSelectors { get; set; }
 		public Appearance TemplateAddRowAppearance { get; set; } = new Appearance();
+		public Appearance AddRowCellAppearance { get; set; } = new Appearance();
 		public Appearance SelectedCellAppearance { get; set; } = new Appearance();
 		public ShowExpansionIndicator ExpansionIndicator { get; set; }
 		public DefaultableBoolean AllowDelete { get; set; }
@@ -40,6 +100,7 @@ namespace Infragistics.Win.UltraWinGrid
 		public AllowRowSummaries AllowRowSummaries { get; set; }
 		public TipStyle TipStyleCell { get; set; }
 		public RowSizing RowSizing { get; set; }
+		public int RowSizingAutoMaxLines { get; set; }
 		public HeaderPlacement HeaderPlacement { get; set; }
 		public AllowColSizing AllowColSizing { get; set; }
 		public AllowColMoving AllowColMoving { get; set; }
@@ -83,5 +144,42 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			this.CellSpacing = 0;
 		}
+		public Appearance AddRowAppearance { get; set; } = new Appearance();
+		public Appearance SelectedRowAppearance { get; set; } = new Appearance();
+		public Appearance RowSelectorAppearance { get; set; } = new Appearance();
+		public Appearance RowPreviewAppearance { get; set; } = new Appearance();
+		public Appearance SummaryFooterAppearance { get; set; } = new Appearance();
+		public Appearance DataErrorRowAppearance { get; set; } = new Appearance();
+		public Appearance DataErrorRowSelectorAppearance { get; set; } = new Appearance();
+		public Appearance TemplateAddRowPromptAppearance { get; set; } = new Appearance();
+		public Appearance SpecialRowSeparatorAppearance { get; set; } = new Appearance();
+		public Appearance NoVisibleRowsMessageAppearance { get; set; } = new Appearance();
+		public Appearance NoRowsInDataSourceMessageAppearance { get; set; } = new Appearance();
+		public int RowSelectorWidth { get; set; }
+		public DefaultableBoolean SummaryFooterCaptionVisible { get; set; }
+		public UIElementBorderStyle BorderStyleSummaryFooter { get; set; }
+		public UIElementBorderStyle BorderStyleSpecialRowSeparator { get; set; }
+		public string TemplateAddRowPrompt { get; set; }
+		public int TemplateAddRowSpacingAfter { get; set; }
+		public int TemplateAddRowSpacingBefore { get; set; }
+		public SpecialRowSeparator SpecialRowSeparator { get; set; }
+		public int SpecialRowSeparatorHeight { get; set; }
+		public DefaultableBoolean NoVisibleRowsMessageEnabled { get; set; }
+		public string NoVisibleRowsMessageText { get; set; }
+		public DefaultableBoolean NoRowsInDataSourceMessageEnabled { get; set; }
+		public string NoRowsInDataSourceMessageText { get; set; }
+		public RowLayoutSizing AllowRowLayoutCellSizing { get; set; }
+		public RowLayoutSizing AllowRowLayoutLabelSizing { get; set; }
+		public void ResetHeaderPlacement()
+		{
+			this.HeaderPlacement = default(HeaderPlacement);
+		}
+		public RowSizingArea RowSizingArea { get; set; }
+		public Appearance HotTrackRowSelectorAppearance { get; set; } = new Appearance();
+		public Appearance HotTrackHeaderAppearance { get; set; } = new Appearance();
+		public Appearance HotTrackRowCellAppearance { get; set; } = new Appearance();
+		public Appearance HotTrackCellAppearance { get; set; } = new Appearance();
+		public Appearance HotTrackRowAppearance { get; set; } = new Appearance();
+		public Appearance GroupByRowHotTrackAppearance { get; set; } = new Appearance();
 	}
 }

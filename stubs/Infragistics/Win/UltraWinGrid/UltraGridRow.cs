@@ -32,7 +32,23 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.ParentCollection == null ? null : this.ParentCollection.ParentRow; }
 		}
 
-		public bool Expanded { get; set; }
+		private bool expanded;
+
+		/// <summary>Expanding raises the grid's BeforeRowExpanded (a cancel keeps the row collapsed) and then AfterRowExpanded; collapsing raises AfterRowCollapsed.</summary>
+		public bool Expanded
+		{
+			get { return this.expanded; }
+			set
+			{
+				if (value == this.expanded)
+					return;
+				if (this.Grid != null && !this.Grid.OnBeforeRowExpandChange(this, value))
+					return;
+				this.expanded = value;
+				if (this.Grid != null)
+					this.Grid.OnAfterRowExpandChange(this, value);
+			}
+		}
 
 		/// <summary>A plain stand-in: the row keeps its height.</summary>
 		public void PerformAutoSize()
@@ -99,6 +115,59 @@ namespace Infragistics.Win.UltraWinGrid
 					rows.Add(this);
 				}
 			}
+		}
+
+		/// <summary>Commits the row's changes to its list object and raises the grid's AfterRowUpdate.</summary>
+		public bool Update()
+		{
+			System.ComponentModel.IEditableObject editable = this.ListObject as System.ComponentModel.IEditableObject;
+			if (editable != null)
+				editable.EndEdit();
+			this.Grid.OnAfterRowUpdate(new RowEventArgs { Row = this });
+			return true;
+		}
+
+		/// <summary>The first, last, next or previous row of the row's collection (null past either end).</summary>
+		public UltraGridRow GetSibling(SiblingRow sibling)
+		{
+			RowsCollection rows = this.ParentCollection ?? this.Grid.Rows;
+			int index = sibling == SiblingRow.First ? 0 : sibling == SiblingRow.Last ? rows.Count - 1 : sibling == SiblingRow.Next ? this.Index + 1 : this.Index - 1;
+			return index >= 0 && index < rows.Count ? rows[index] : null;
+		}
+
+		/// <summary>Whether the row has rows in a child band.</summary>
+		public bool HasChild()
+		{
+			return this.GetChild(ChildRow.First) != null;
+		}
+
+		/// <summary>The first row of the first child band that has rows, or the last row of the last one (null when there are none).</summary>
+		public UltraGridRow GetChild(ChildRow child)
+		{
+			List<RowsCollection> withRows = new List<RowsCollection>(this.ChildRowsCollections).FindAll(rows => rows.Count > 0);
+			if (withRows.Count == 0)
+				return null;
+			RowsCollection childRows = withRows[child == ChildRow.First ? 0 : withRows.Count - 1];
+			return childRows[child == ChildRow.First ? 0 : childRows.Count - 1];
+		}
+
+		public bool HasNextSibling()
+		{
+			return this.GetSibling(SiblingRow.Next) != null;
+		}
+
+		public bool HasPrevSibling()
+		{
+			return this.GetSibling(SiblingRow.Previous) != null;
+		}
+
+		/// <summary>Whether a row above this one in its parent chain is of the band (of any band where band is null).</summary>
+		public bool HasParent(UltraGridBand band)
+		{
+			for (UltraGridRow parent = this.ParentRow; parent != null; parent = parent.ParentRow)
+				if (band == null || parent.Band == band)
+					return true;
+			return false;
 		}
 
 		/// <summary>Makes the row the grid's active row.</summary>
@@ -237,5 +306,41 @@ namespace Infragistics.Win.UltraWinGrid
 				AppearanceData.Merge(ref appData, this.Band.Layout.Override.CellAppearance, ref flags);
 			this.ResolveAppearance(ref appData, flags);
 		}
+		public int RowSpacingAfter { get; set; }
+		public int RowSpacingBefore { get; set; }
+		public object Tag { get; set; }
+		public Appearance RowSelectorAppearance { get; set; } = new Appearance();
+		public Appearance PreviewAppearance { get; set; } = new Appearance();
+		/// <summary>The row's element where the grid shows it (null when the row is not shown).</summary>
+		/// <summary>Whether printing starts a new page at this row (kept).</summary>
+		public bool StartsNewPrintedPage { get; set; }
+
+		/// <summary>Expands the row and all its descendant rows.</summary>
+		public void ExpandAll()
+		{
+			this.Expanded = true;
+			foreach (RowsCollection childRows in this.ChildRowsCollections)
+				childRows.ExpandAll(true);
+		}
+
+		/// <summary>The row's element in the active row scroll region.</summary>
+		public UIElement GetUIElement()
+		{
+			return this.GetUIElement(this.Grid == null ? null : this.Grid.ActiveRowScrollRegion);
+		}
+
+		public UIElement GetUIElement(RowScrollRegion rowScrollRegion)
+		{
+			System.Drawing.Rectangle? rect = this.Grid == null ? null : this.Grid.GetRowRect(this);
+			if (rect == null)
+				return null;
+			return new RowUIElement(this.Grid.DisplayLayout.UIElement, this) { Rect = rect.Value };
+		}
+		/// <summary>The row's child bands with their rows.</summary>
+		public ChildBandsCollection ChildBands
+		{
+			get { return new ChildBandsCollection(this); }
+		}
+		public string ToolTipText { get; set; }
 	}
 }

@@ -6,5 +6,6 @@ namespace Infragistics.Win.UltraWinListView
 		Default,
 		None,
 		AllItemsAndHeader,
+		VisibleItemsAndHeader,
 	}
 }

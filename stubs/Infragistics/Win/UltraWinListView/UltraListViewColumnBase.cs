@@ -34,6 +34,17 @@ namespace Infragistics.Win.UltraWinListView
 
 		/// <summary>0 or less means the default width.</summary>
 		public int Width { get; set; }
+
+		/// <summary>Sizes the column to its header text and the texts of the list view's items (the main column's item values).</summary>
+		public void PerformAutoResize()
+		{
+			System.Drawing.Font font = this.Control != null ? this.Control.Font : System.Drawing.SystemFonts.DefaultFont;
+			int width = System.Windows.Forms.TextRenderer.MeasureText(this.Text ?? string.Empty, font).Width;
+			if (this.Control != null && this is UltraListViewMainColumn)
+				foreach (UltraListViewItem item in this.Control.Items)
+					width = System.Math.Max(width, System.Windows.Forms.TextRenderer.MeasureText(System.Convert.ToString(item.Value), font).Width);
+			this.Width = width + 8;
+		}
 		public DefaultableBoolean AllowMoving { get; set; }
 		public DefaultableBoolean AllowSizing { get; set; }
 		public DefaultableBoolean AllowSorting { get; set; }

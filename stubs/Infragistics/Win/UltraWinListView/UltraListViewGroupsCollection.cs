@@ -31,6 +31,29 @@ namespace Infragistics.Win.UltraWinListView
 			return group;
 		}
 
+		public UltraListViewGroup Add(string key, string text)
+		{
+			UltraListViewGroup group = this.Add(key);
+			group.Text = text;
+			return group;
+		}
+
+		/// <summary>The group with the key, null if none.</summary>
+		public UltraListViewGroup this[string key]
+		{
+			get { return this.groups.Find(g => g.Key == key); }
+		}
+
+		public bool Exists(string key)
+		{
+			return this.groups.Exists(g => g.Key == key);
+		}
+
+		public void Clear()
+		{
+			this.groups.Clear();
+		}
+
 		public IEnumerator<UltraListViewGroup> GetEnumerator()
 		{
 			return this.groups.GetEnumerator();

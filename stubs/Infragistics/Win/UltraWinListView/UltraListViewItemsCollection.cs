@@ -46,6 +46,16 @@ namespace Infragistics.Win.UltraWinListView
 		public void Clear()
 		{
 			this.items.Clear();
+			if (this.control != null)
+				this.control.SelectedItems.Clear();
+		}
+
+		/// <summary>Removes the item (and from the selection).</summary>
+		public void Remove(UltraListViewItem item)
+		{
+			this.items.Remove(item);
+			if (this.control != null)
+				this.control.SelectedItems.Remove(item);
 		}
 
 		public void AddRange(UltraListViewItem[] items)

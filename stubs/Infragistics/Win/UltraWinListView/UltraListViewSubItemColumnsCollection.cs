@@ -49,6 +49,12 @@ namespace Infragistics.Win.UltraWinListView
 			this.columns.Clear();
 		}
 
+		public void AddRange(UltraListViewSubItemColumn[] columns)
+		{
+			foreach (UltraListViewSubItemColumn column in columns)
+				this.Add(column);
+		}
+
 		public int IndexOf(UltraListViewSubItemColumn column)
 		{
 			return this.columns.IndexOf(column);

@@ -14,6 +14,16 @@ namespace Infragistics.Win.UltraWinListView
 		{
 			UIElementsCollection oldElements = this.ChildElements;
 			this.childElementsCollection = null;
+			IUIElementCreationFilter creationFilter = this.listView.CreationFilter;
+			if (creationFilter != null && creationFilter.BeforeCreateChildElements(this))
+				return;
+			this.PositionDefaultChildElements(oldElements);
+			if (creationFilter != null)
+				creationFilter.AfterCreateChildElements(this);
+		}
+
+		private void PositionDefaultChildElements(UIElementsCollection oldElements)
+		{
 			System.Drawing.Rectangle rect = this.RectInsideBorders;
 			if (this.listView.View == UltraListViewStyle.Details)
 			{

@@ -9,5 +9,6 @@ namespace Infragistics.Win.UltraWinListView
 		/// <summary>A negative size (the initial value) takes the default image size.</summary>
 		public Size ImageSize { get; set; } = new Size(-1, -1);
 		public ImageList ImageList { get; set; }
+		public CheckBoxStyle CheckBoxStyle { get; set; }
 	}
 }

@@ -5,5 +5,7 @@ namespace Infragistics.Win.UltraWinLiveTileView
 	{
 		FillWhenLarger,
 		Fill,
+		No,
+		Default,
 	}
 }

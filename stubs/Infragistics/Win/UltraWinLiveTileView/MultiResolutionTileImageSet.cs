@@ -12,6 +12,17 @@ namespace Infragistics.Win.UltraWinLiveTileView
 
 		internal IMultiResolutionTileImageSetOwner Owner { get; set; }
 
+		private TileImage allResolutions;
+
+		/// <summary>The image used at every scale that has none of its own, made on first use.</summary>
+		public TileImage AllResolutions
+		{
+			get { return this.allResolutions ?? (this.allResolutions = new TileImage()); }
+		}
+
+		/// <summary>How the set's images are scaled.</summary>
+		public ImageScaling Scaling { get; set; }
+
 		/// <summary>Takes the images of each scale from <paramref name="source"/> and the given owner.</summary>
 		internal void InitializeFrom(MultiResolutionTileImageSet source, IMultiResolutionTileImageSetOwner owner)
 		{

@@ -46,6 +46,28 @@ namespace Infragistics.Win.UltraWinLiveTileView
 
 		public TileGroup Group { get; internal set; }
 
+		private TileAppearanceSet appearance;
+		private MultiResolutionTileImageSet smallImage;
+		private TileImage collapsedImage;
+
+		/// <summary>The tile's appearances, made on first use.</summary>
+		public TileAppearanceSet Appearance
+		{
+			get { return this.appearance ?? (this.appearance = new TileAppearanceSet()); }
+		}
+
+		/// <summary>The small image shown with the tile's name, one for each scale, made on first use.</summary>
+		public MultiResolutionTileImageSet SmallImage
+		{
+			get { return this.smallImage ?? (this.smallImage = new MultiResolutionTileImageSet()); }
+		}
+
+		/// <summary>The image shown for the tile in the collapsed view, made on first use.</summary>
+		public TileImage CollapsedImage
+		{
+			get { return this.collapsedImage ?? (this.collapsedImage = new TileImage()); }
+		}
+
 		public UltraLiveTileView Control
 		{
 			get { return this.Group != null ? this.Group.Control : null; }

@@ -26,6 +26,14 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			get { return this.tiles ?? (this.tiles = new TilesCollection(this)); }
 		}
 
+		private TileAppearanceSet appearance;
+
+		/// <summary>The group's appearances, made on first use.</summary>
+		public TileAppearanceSet Appearance
+		{
+			get { return this.appearance ?? (this.appearance = new TileAppearanceSet()); }
+		}
+
 		public TileGroupTextAreaAppearanceSet TextAreaAppearance
 		{
 			get { return this.textAreaAppearance ?? (this.textAreaAppearance = new TileGroupTextAreaAppearanceSet()); }

@@ -20,6 +20,14 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			return group;
 		}
 
+		/// <summary>Adds a group with the key and caption text.</summary>
+		public TileGroup Add(string key, string text)
+		{
+			TileGroup group = this.Add(key);
+			group.Text = text;
+			return group;
+		}
+
 		public TileGroup this[string key]
 		{
 			get
@@ -29,6 +37,14 @@ namespace Infragistics.Win.UltraWinLiveTileView
 						return group;
 				return null;
 			}
+		}
+
+		/// <summary>Removes the group with the key (nothing when there is none).</summary>
+		public void Remove(string key)
+		{
+			TileGroup group = this[key];
+			if (group != null)
+				this.Remove(group);
 		}
 
 		protected override void InsertItem(int index, TileGroup item)

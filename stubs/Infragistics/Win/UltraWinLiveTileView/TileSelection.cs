@@ -4,5 +4,6 @@ namespace Infragistics.Win.UltraWinLiveTileView
 	public enum TileSelection
 	{
 		OnlyOne,
+		Disabled,
 	}
 }

@@ -37,6 +37,24 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			return false;
 		}
 
+		/// <summary>Adds a static tile with the key and returns it.</summary>
+		public StaticTile AddStaticTile(string key)
+		{
+			StaticTile tile = new StaticTile();
+			tile.Key = key;
+			this.Add(tile);
+			return tile;
+		}
+
+		/// <summary>Adds a live tile with the key and returns it.</summary>
+		public LiveTile AddLiveTile(string key)
+		{
+			LiveTile tile = new LiveTile();
+			tile.Key = key;
+			this.Add(tile);
+			return tile;
+		}
+
 		protected override void InsertItem(int index, TileBase item)
 		{
 			item.Group = this.group;

@@ -28,6 +28,8 @@ namespace Infragistics.Win.UltraWinLiveTileView
 		public event ApplicationBarInitializingHandler ApplicationBarInitializing;
 		public event ApplicationBarButtonClickHandler ApplicationBarButtonClick;
 		public event GroupEnteringEditModeHandler GroupEnteringEditMode;
+		public event TileSelectionChangedHandler TileSelectionChanged;
+		public event ExpandedStateChangedHandler ExpandedStateChanged;
 
 		public TileGroupsCollection Groups
 		{
@@ -82,7 +84,25 @@ namespace Infragistics.Win.UltraWinLiveTileView
 		}
 
 		public ResolutionScale ResolutionScale { get; set; } = ResolutionScale.Scale100Percent;
-		public bool Expanded { get; set; } = true;
+		private bool expanded = true;
+
+		/// <summary>Whether the tiles show expanded (else the collapsed overview); a change raises ExpandedStateChanging, which can cancel it, then ExpandedStateChanged.</summary>
+		public bool Expanded
+		{
+			get { return this.expanded; }
+			set
+			{
+				if (value == this.expanded)
+					return;
+				ExpandedStateChangingEventArgs changing = new ExpandedStateChangingEventArgs();
+				this.OnExpandedStateChanging(changing);
+				if (changing.Cancel)
+					return;
+				this.expanded = value;
+				this.Invalidate();
+				this.OnExpandedStateChanged(new ExpandedStateChangedEventArgs());
+			}
+		}
 		public bool DpiAware { get; set; }
 		public Color ImageTransparentColor { get; set; } = Color.Transparent;
 		public ImageScaling ImageScaling { get; set; }
@@ -127,6 +147,18 @@ namespace Infragistics.Win.UltraWinLiveTileView
 		{
 			if (this.ExpandedStateChanging != null)
 				this.ExpandedStateChanging(this, e);
+		}
+
+		protected virtual void OnExpandedStateChanged(ExpandedStateChangedEventArgs e)
+		{
+			if (this.ExpandedStateChanged != null)
+				this.ExpandedStateChanged(this, e);
+		}
+
+		protected virtual void OnTileSelectionChanged(TileSelectionChangedEventArgs e)
+		{
+			if (this.TileSelectionChanged != null)
+				this.TileSelectionChanged(this, e);
 		}
 
 		protected virtual void OnTileDragging(TileDraggingEventArgs e)
@@ -235,6 +267,37 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			return texts;
 		}
 
+		public bool AnimationEnabled { get; set; } = true;
+
+		/// <summary>The tile at the point (client coordinates), or null.</summary>
+		public TileBase TileFromPoint(Point point)
+		{
+			return this.GetTileFromPoint(point);
+		}
+
+		private UIElements.UltraLiveTileViewUIElement uiElement;
+
+		/// <summary>The element covering the view; its children are the tiles' elements (made again on each use).</summary>
+		public UIElements.UltraLiveTileViewUIElement UIElement
+		{
+			get
+			{
+				if (this.uiElement == null)
+					this.uiElement = new UIElements.UltraLiveTileViewUIElement(this);
+				this.uiElement.Rect = this.ClientRectangle;
+				this.uiElement.DirtyChildElements(false);
+				this.uiElement.VerifyChildElements();
+				return this.uiElement;
+			}
+		}
+
+		/// <summary>The bounds of each tile in client coordinates.</summary>
+		internal List<KeyValuePair<object, Rectangle>> GetTileBounds()
+		{
+			int contentHeight;
+			return this.GetItemBounds(out contentHeight).FindAll(item => item.Key is TileBase);
+		}
+
 		/// <summary>The tile at the point, or null.</summary>
 		private TileBase GetTileFromPoint(Point point)
 		{
@@ -288,10 +351,22 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			base.OnMouseDown(e);
 		}
 
-		/// <summary>A left click on a tile raises TileClick for it.</summary>
+		/// <summary>A left click on a tile raises TileClick for it; a right click selects or deselects it and raises TileSelectionChanged.</summary>
 		protected override void OnMouseClick(MouseEventArgs e)
 		{
 			base.OnMouseClick(e);
+			if (e.Button == MouseButtons.Right)
+			{
+				// A right click on a tile selects it or takes it out of the selection.
+				TileBase selected = this.GetTileFromPoint(e.Location);
+				if (selected == null)
+					return;
+				if (!this.selectedTiles.Remove(selected))
+					this.selectedTiles.Add(selected);
+				this.Invalidate();
+				this.OnTileSelectionChanged(new TileSelectionChangedEventArgs(this.selectedTiles));
+				return;
+			}
 			if (e.Button != MouseButtons.Left)
 				return;
 			TileBase tile = this.GetTileFromPoint(e.Location);

@@ -19,6 +19,14 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			this.owner = owner;
 		}
 
+		/// <summary>Adds an empty frame and returns it.</summary>
+		public LiveTileFrameWide Add()
+		{
+			LiveTileFrameWide frame = new LiveTileFrameWide();
+			this.Add(frame);
+			return frame;
+		}
+
 		LiveTileContentBase IFramesCollection.GetContent(int index)
 		{
 			return index >= 0 && index < this.Count ? this[index].Content : null;

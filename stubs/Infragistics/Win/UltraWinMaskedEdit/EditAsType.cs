@@ -5,6 +5,7 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 	{
 		UseSpecifiedMask,
 		Time,
-		DateTime
+		DateTime,
+		String
 	}
 }

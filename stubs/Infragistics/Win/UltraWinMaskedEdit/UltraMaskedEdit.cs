@@ -8,6 +8,8 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 	/// <summary>Value keeps what is set and shows as the text (a time as a time); a new value raises ValueChanged.</summary>
 	public class UltraMaskedEdit : TextBox, ISupportInitialize
 	{
+		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
+		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 		private object value;
 

@@ -58,6 +58,13 @@ namespace Infragistics.Win.UltraWinRadialMenu
 			set { this.wedgeSpacingInDegrees = value; this.Version++; }
 		}
 
+		public Appearance Appearance { get { return this.appearance ?? (this.appearance = new Appearance()); } set { this.appearance = value; } }
+		public Appearance InnerRingAppearance { get { return this.innerRingAppearance ?? (this.innerRingAppearance = new Appearance()); } set { this.innerRingAppearance = value; } }
+		public Appearance OuterRingAppearance { get { return this.outerRingAppearance ?? (this.outerRingAppearance = new Appearance()); } set { this.outerRingAppearance = value; } }
+		private Appearance appearance;
+		private Appearance innerRingAppearance;
+		private Appearance outerRingAppearance;
+
 		/// <summary>Counts the changes of the settings.</summary>
 		public int Version { get; private set; }
 

@@ -3,10 +3,16 @@ namespace Infragistics.Win.UltraWinRadialMenu
 {
 	public class NumericGaugeToolTickmark
 	{
+		public NumericGaugeToolTickmark()
+		{
+		}
+
 		public NumericGaugeToolTickmark(int value)
 		{
 			this.Value = value;
 		}
+
+		public bool ShowLabel { get; set; } = true;
 
 		public int Value { get; set; }
 		public string KeyTip { get; set; }

@@ -32,6 +32,33 @@ namespace Infragistics.Win.UltraWinRadialMenu
 
 		public string Text { get; set; }
 		public bool Visible { get; set; } = true;
+		public int VisiblePosition { get; set; } = -1;
+		public bool Checkable { get; set; }
+		public bool Checked { get; set; }
+		public ChildToolRelativeOrigin ChildToolRelativeOrigin { get; set; }
+		public ChildToolCheckBehavior ChildToolCheckBehavior { get; set; }
+		public ChildToolDisplayStyle ChildToolDisplayStyle { get; set; }
+		public int LastToggledChildToolIndex { get; set; } = -1;
+		public bool UseAppearanceOfLastToggledChildTool { get; set; }
+		public bool UseToolTipTextOfLastToggledChildTool { get; set; }
+
+		private RadialMenuToolsCollection tools;
+		private RadialMenuToolSettings toolSettings;
+
+		/// <summary>The tool's child tools (its level of the menu).</summary>
+		public RadialMenuToolsCollection Tools
+		{
+			get { return this.tools ?? (this.tools = new RadialMenuToolsCollection(this)); }
+		}
+
+		/// <summary>The tool's own appearances.</summary>
+		public RadialMenuToolSettings ToolSettings
+		{
+			get { return this.toolSettings ?? (this.toolSettings = new RadialMenuToolSettings()); }
+		}
+
+		/// <summary>The tool whose Tools hold this one (null for a center tool).</summary>
+		public RadialMenuTool ParentTool { get; internal set; }
 		public bool Enabled { get; set; } = true;
 		public string KeyTip { get; set; }
 		public int WedgeSpan { get; set; } = 1;
@@ -49,9 +76,13 @@ namespace Infragistics.Win.UltraWinRadialMenu
 		/// <summary>The menu the tool belongs to.</summary>
 		public UltraRadialMenu RadialMenu { get; private set; }
 
+		/// <summary>Joins the tool and its child tools to the menu.</summary>
 		internal virtual void InitializeRadialMenu(UltraRadialMenu radialMenu)
 		{
 			this.RadialMenu = radialMenu;
+			if (this.tools != null)
+				foreach (RadialMenuTool child in this.tools)
+					child.InitializeRadialMenu(radialMenu);
 		}
 
 		internal virtual bool ShouldShowDrillDownButton()

@@ -8,8 +8,23 @@ namespace Infragistics.Win.UltraWinSchedule
 		public RecurrencePatternFrequency PatternFrequency { get; set; }
 		public RecurrenceRangeLimit RangeLimit { get; set; }
 		public int RangeMaxOccurrences { get; set; }
+		public System.DateTime RangeStartDate { get; set; }
+		public System.DateTime RangeEndDate { get; set; }
+		public System.TimeSpan OccurrenceStartTime { get; set; }
+		public System.TimeSpan OccurrenceDuration { get; set; }
+		public int PatternInterval { get; set; } = 1;
+		public int PatternDayOfMonth { get; set; }
+		public int PatternMonthOfYear { get; set; }
+		public RecurrencePatternDaysOfWeek PatternDaysOfWeek { get; set; }
+		public RecurrencePatternOccurrenceOfDayInMonth PatternOccurrenceOfDayInMonth { get; set; }
+		public RecurrencePatternType PatternType { get; set; }
 
 		public AppointmentRecurrenceVariances Variances { get; } = new AppointmentRecurrenceVariances();
+
+		/// <summary>Starts a pattern for the appointment (the stand-in keeps no pattern dates, so nothing is taken from it).</summary>
+		public void InitializeFromAppointment(Appointment appointment)
+		{
+		}
 
 		/// <summary>Takes the pattern of the source (its description).</summary>
 		public void InitializeFrom(AppointmentRecurrence source, bool copyVariances)

@@ -3,5 +3,17 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public class DateInterval : DateTimeInterval
 	{
+		public DateInterval()
+		{
+		}
+
+		public DateInterval(int interval, DateIntervalUnits intervalUnits)
+		{
+			this.Interval = interval;
+			this.IntervalUnits = intervalUnits;
+		}
+
+		public int Interval { get; set; }
+		public DateIntervalUnits IntervalUnits { get; set; }
 	}
 }

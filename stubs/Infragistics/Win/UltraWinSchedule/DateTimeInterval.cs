@@ -3,5 +3,7 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public abstract class DateTimeInterval
 	{
+		/// <summary>The text shown for the interval's header.</summary>
+		public string LabelText { get; set; }
 	}
 }

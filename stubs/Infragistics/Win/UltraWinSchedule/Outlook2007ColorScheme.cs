@@ -6,6 +6,9 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public class Outlook2007ColorScheme
 	{
+		public Color ControlForeColor { get; set; } = Color.Black;
+		public Color WorkingHourTimeSlotBackColor { get; set; } = Color.White;
+		public Color NonWorkingHourTimeSlotBackColor { get; set; } = Color.FromArgb(230, 237, 247);
 		private static readonly Color DefaultBaseColor = Color.FromArgb(141, 174, 217);
 
 		public Outlook2007ColorScheme() : this(Color.Empty)

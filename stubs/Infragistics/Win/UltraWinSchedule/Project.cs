@@ -4,6 +4,8 @@ namespace Infragistics.Win.UltraWinSchedule
 	public class Project
 	{
 		public string Name { get; set; }
+		public string Key { get; set; }
+		public System.DateTime StartDate { get; set; }
 		public CalendarInfo CalendarInfo { get; set; }
 
 		public Task TaskFromRowNumber(int rowNumber)

@@ -14,7 +14,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.Result = RecurrenceDialogResult.Cancel;
 			this.description.Text = recurrence.Description;
 			FlowLayoutPanel buttons = new FlowLayoutPanel { Dock = DockStyle.Fill };
-			buttons.Controls.Add(this.CreateButton("OK", RecurrenceDialogResult.Ok));
+			buttons.Controls.Add(this.CreateButton("OK", RecurrenceDialogResult.OK));
 			buttons.Controls.Add(this.CreateButton("Cancel", RecurrenceDialogResult.Cancel));
 			Button remove = this.CreateButton("Remove Recurrence", RecurrenceDialogResult.RemoveRecurrence);
 			remove.Enabled = hasRecurrence;
@@ -35,7 +35,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			button.Click += (sender, e) =>
 			{
 				this.Result = result;
-				if (result == RecurrenceDialogResult.Ok)
+				if (result == RecurrenceDialogResult.OK)
 					this.Recurrence.Description = this.description.Text;
 				this.Close();
 			};

@@ -4,9 +4,36 @@ namespace Infragistics.Win.UltraWinSchedule
 	public class Task
 	{
 		private readonly TaskDependenciesCollection dependencies = new TaskDependenciesCollection();
-		private readonly TasksCollection tasks = new TasksCollection();
+		private readonly TasksCollection tasks;
+		private readonly TaskResourcesCollection resources;
+
+		public Task()
+		{
+			this.tasks = new TasksCollection(null, this);
+			this.resources = new TaskResourcesCollection(this);
+		}
 
 		public string Name { get; set; }
+		public string Key { get; set; }
+		public System.DateTime StartDateTime { get; set; }
+		public System.TimeSpan Duration { get; set; }
+		public bool Milestone { get; set; }
+		public float PercentComplete { get; set; }
+		public System.DateTime Deadline { get; set; }
+
+		/// <summary>The task whose child tasks hold this one (null for a root task).</summary>
+		public Task Parent { get; internal set; }
+
+		public System.DateTime EndDateTime
+		{
+			get { return this.StartDateTime + this.Duration; }
+		}
+
+		/// <summary>The owners working on the task.</summary>
+		public TaskResourcesCollection Resources
+		{
+			get { return this.resources; }
+		}
 		public int RowNumber { get; set; }
 		public Project Project { get; set; }
 		public CalendarInfo CalendarInfo { get; set; }

@@ -3,5 +3,17 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public class TimeInterval : DateTimeInterval
 	{
+		public TimeInterval()
+		{
+		}
+
+		public TimeInterval(int interval, TimeIntervalUnits intervalUnits)
+		{
+			this.Interval = interval;
+			this.IntervalUnits = intervalUnits;
+		}
+
+		public int Interval { get; set; }
+		public TimeIntervalUnits IntervalUnits { get; set; }
 	}
 }

@@ -20,6 +20,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		public bool AllowNull { get; set; }
 		public UltraCalendarInfo CalendarInfo { get; set; }
 		public bool SpinButtonsVisible { get; set; }
+		public SpinButtonIntervalSettings SpinButtonIntervalSettings { get; } = new SpinButtonIntervalSettings();
 		public SpinIncrementUnit SpinButtonIncrement { get; set; }
 		public int SpinButtonIncrementValue { get; set; }
 		/// <summary>Whether spinning past the last date goes on from the first (and back).</summary>

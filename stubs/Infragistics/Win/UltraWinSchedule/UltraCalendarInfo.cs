@@ -1,8 +1,10 @@
 // Stand-in for the vendor control library (not its code): the calendar data component behind the schedule controls.
 namespace Infragistics.Win.UltraWinSchedule
 {
-	public class UltraCalendarInfo : System.ComponentModel.Component
+	public class UltraCalendarInfo : CalendarInfo
 	{
+		public bool AllowAllDayEvents { get; set; } = true;
+		public Day ActivateDay(System.DateTime date) { /* makes the date the active day */ this.ActiveDay = new Day(date); return this.ActiveDay; }
 		private readonly HolidaysCollection holidays = new HolidaysCollection();
 		private readonly OwnersCollection owners;
 		private readonly AppointmentsCollection appointments;
@@ -111,6 +113,9 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		public bool AllowRecurringAppointments { get; set; }
 
+		/// <summary>How many activities (appointments, notes) the user may select; the stand-in only keeps it.</summary>
+		public SelectType SelectTypeActivity { get; set; }
+
 		/// <summary>The earliest and latest dates the calendar offers.</summary>
 		public System.DateTime MinDate { get; set; } = System.DateTime.MinValue;
 		public System.DateTime MaxDate { get; set; } = System.DateTime.MaxValue;
@@ -125,8 +130,19 @@ namespace Infragistics.Win.UltraWinSchedule
 			return inRange;
 		}
 
+		/// <summary>Raised before the recurrence dialog of an appointment opens; a handler that cancels shows its own dialog.</summary>
+		public event DisplayAppointmentRecurrenceDialogEventHandler BeforeDisplayAppointmentRecurrenceDialog;
+
+		/// <summary>Does what the Recurrence button of the appointment dialog does: raises BeforeDisplayAppointmentRecurrenceDialog
+		/// (the stand-in has no recurrence dialog of its own).</summary>
+		internal void DisplayAppointmentRecurrenceDialog(Appointment appointment)
+		{
+			if (this.BeforeDisplayAppointmentRecurrenceDialog != null)
+				this.BeforeDisplayAppointmentRecurrenceDialog(this, new DisplayAppointmentRecurrenceDialogEventArgs(appointment, appointment.Recurrence != null || appointment.RecurringAppointmentRoot != null));
+		}
+
 		/// <summary>Raises BeforeDisplayAppointmentDialog; unless a handler cancels, shows the appointment in a modal dialog
-		/// (the stand-in's: its subject as title, its description).</summary>
+		/// (the stand-in's: its subject as title, its description, a Recurrence button).</summary>
 		public void DisplayAppointmentDialog(Appointment appointment)
 		{
 			DisplayAppointmentDialogEventArgs e = new DisplayAppointmentDialogEventArgs(appointment);
@@ -144,9 +160,29 @@ namespace Infragistics.Win.UltraWinSchedule
 					Dock = System.Windows.Forms.DockStyle.Fill,
 					Text = appointment.Description
 				});
+				System.Windows.Forms.Button recurrence = new System.Windows.Forms.Button { Text = "Recurrence...", Dock = System.Windows.Forms.DockStyle.Bottom };
+				recurrence.Click += (sender, args) => this.DisplayAppointmentRecurrenceDialog(appointment);
+				dialog.Controls.Add(recurrence);
 				dialog.ShowDialog();
 			}
+			// Closing the dialog saves the appointment, which is validated first.
+			this.OnValidateAppointment(new ValidateAppointmentEventArgs(appointment));
 		}
+
+		/// <summary>Raised when an appointment is saved from its dialog.</summary>
+		public event ValidateAppointmentEventHandler ValidateAppointment;
+
+		protected virtual void OnValidateAppointment(ValidateAppointmentEventArgs e)
+		{
+			if (this.ValidateAppointment != null)
+				this.ValidateAppointment(this, e);
+		}
+
+		/// <summary>When the calendar's day begins, measured from midnight (negative: on the day before).</summary>
+		public System.TimeSpan LogicalDayOffset { get; set; }
+
+		/// <summary>How long the calendar's day lasts.</summary>
+		public System.TimeSpan LogicalDayDuration { get; set; } = System.TimeSpan.FromDays(1);
 
 		public UltraCalendarInfo(System.ComponentModel.IContainer container) : this()
 		{
@@ -176,8 +212,22 @@ namespace Infragistics.Win.UltraWinSchedule
 		public OwnersDataBinding DataBindingsForOwners { get; } = new OwnersDataBinding();
 		public NotesDataBinding DataBindingsForNotes { get; } = new NotesDataBinding();
 
-		/// <summary>The day the calendar's views show as active.</summary>
-		public Day ActiveDay { get; set; }
+		private Day activeDay;
+
+		/// <summary>The day the calendar's views show as active; a move to another date raises AfterActiveDayChanged.</summary>
+		public Day ActiveDay
+		{
+			get { return this.activeDay; }
+			set
+			{
+				bool changed = (this.activeDay == null) != (value == null) || (value != null && value.Date != this.activeDay.Date);
+				this.activeDay = value;
+				if (changed && this.AfterActiveDayChanged != null)
+					this.AfterActiveDayChanged(this, new AfterActiveDayChangedEventArgs(value));
+			}
+		}
+
+		public event AfterActiveDayChangedEventHandler AfterActiveDayChanged;
 
 		private readonly SelectedNotesCollection selectedNotes;
 

@@ -7,6 +7,11 @@ namespace Infragistics.Win.UltraWinSchedule
 	/// </summary>
 	public class UltraDayView : ControlWithActivityBase
 	{
+		public Infragistics.Win.Appearance TimeSlotDescriptorAppearance { get; } = new Infragistics.Win.Appearance();
+		public Infragistics.Win.Appearance WorkingHourTimeSlotAppearance { get; } = new Infragistics.Win.Appearance();
+		public Infragistics.Win.Appearance NonWorkingHourTimeSlotAppearance { get; } = new Infragistics.Win.Appearance();
+		public Infragistics.Win.Appearance SelectedTimeSlotAppearance { get; } = new Infragistics.Win.Appearance();
+		public TimeSlot GetTimeSlotFromTime(System.DateTime time) { /* the slot holding the time of day */ foreach (TimeSlot slot in this.TimeSlots) if (time.TimeOfDay >= slot.StartTime && time.TimeOfDay < slot.EndTime) return slot; return null; }
 		private readonly InViewColumnsCollection inViewColumns = new InViewColumnsCollection();
 
 		public AllDayEventAreaScrolling AllDayEventAreaScrolling { get; set; }
@@ -46,6 +51,12 @@ namespace Infragistics.Win.UltraWinSchedule
 		public int PreferredInViewGroupCount { get; set; }
 		public bool AutoAppointmentCreate { get; set; } = true;
 		public TimeSlotDescriptorLabelStyle TimeSlotDescriptorLabelStyle { get; set; }
+
+		/// <summary>The day's time slots.</summary>
+		public TimeSlotsCollection TimeSlots { get; } = new TimeSlotsCollection();
+
+		/// <summary>The slot shown at the top (the stand-in keeps it).</summary>
+		public TimeSlot FirstVisibleTimeSlot { get; set; }
 
 		public bool AllowColumnResizingResolved
 		{

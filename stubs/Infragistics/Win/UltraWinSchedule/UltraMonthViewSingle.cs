@@ -5,5 +5,18 @@ namespace Infragistics.Win.UltraWinSchedule
 	{
 		public int VisibleWeeks { get; set; }
 		public WeekHeaderDisplayStyle WeekHeaderDisplayStyle { get; set; }
+
+		public MonthViewSingle.UltraMonthViewSingleState CurrentState
+		{
+			get { return (MonthViewSingle.UltraMonthViewSingleState)this.DayState; }
+		}
+
+		public MonthViewSingle.KeyActionMappings KeyActionMappings { get; } = new MonthViewSingle.KeyActionMappings();
+
+		/// <summary>Performs the action as a key would (the shift and control flags are kept by no action here).</summary>
+		public bool PerformAction(MonthViewSingle.UltraMonthViewSingleAction action, bool shift, bool control)
+		{
+			return this.PerformDayAction(action.ToString());
+		}
 	}
 }

@@ -8,6 +8,36 @@ namespace Infragistics.Win.UltraWinSchedule
 		public OwnerNavigationStyle OwnerNavigationStyle { get; set; }
 		public DefaultableBoolean ShowOwnerHeader { get; set; }
 		public TimeDisplayStyleEnum TimeDisplayStyle { get; set; }
+		public AlphaBlendMode AlphaBlendMode { get; set; }
+
+		/// <summary>The state flags (1: the calendar has an active day, 2: it is today) the views share.</summary>
+		protected long DayState
+		{
+			get
+			{
+				Day active = this.CalendarInfo.ActiveDay;
+				return active == null ? 0 : 1 | (active.Date == System.DateTime.Today ? 2 : 0);
+			}
+		}
+
+		/// <summary>Performs an action of the views by name on the calendar's active day; false when the state does not permit it (a move needs an active day).</summary>
+		protected bool PerformDayAction(string action)
+		{
+			if (action == "ActivateToday")
+			{
+				this.CalendarInfo.ActivateDay(System.DateTime.Today);
+				return true;
+			}
+			Day active = this.CalendarInfo.ActiveDay;
+			if (active == null)
+				return false;
+			int days = action == "NextDay" ? 1 : action == "PreviousDay" ? -1 : action == "NextWeek" ? 7 : action == "PreviousWeek" ? -7 : 0;
+			if (days == 0)
+				return false;
+			this.CalendarInfo.ActivateDay(active.Date.AddDays(days));
+			this.Invalidate();
+			return true;
+		}
 
 		/// <summary>The setting, with Default counting as True.</summary>
 		public bool ShowOwnerHeaderResolved

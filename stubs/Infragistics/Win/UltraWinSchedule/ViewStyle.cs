@@ -7,6 +7,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		Office2010,
 		Office2007,
 		Office2003,
-		Standard
+		Standard,
+		Office2000,
+		VisualStudio2005
 	}
 }

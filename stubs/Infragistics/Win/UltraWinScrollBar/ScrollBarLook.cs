@@ -16,6 +16,10 @@ namespace Infragistics.Win.UltraWinScrollBar
 		public DefaultableBoolean ShowMinMaxButtons { get; set; }
 		public Appearance ButtonAppearanceHorizontal { get; set; } = new Appearance();
 		public Appearance ButtonAppearanceVertical { get; set; } = new Appearance();
+		public int VerticalScrollBarWidth { get; set; }
+		public int HorizontalScrollBarHeight { get; set; }
+		public int VerticalScrollBarArrowHeight { get; set; }
+		public int HorizontalScrollBarArrowWidth { get; set; }
 
 		public Appearance Appearance
 		{

@@ -27,6 +27,20 @@ namespace Infragistics.Win.UltraWinTabControl
 		public UltraTabPageControl TabPage { get; set; }
 		public bool Visible { get; set; } = true;
 
+		/// <summary>The tab control's shared controls that this tab does not show.</summary>
+		public SharedControlsCollection ExcludedSharedControls { get; } = new SharedControlsCollection();
+
+		/// <summary>Whether the tab is its tab control's selected tab; setting true selects it.</summary>
+		public bool Selected
+		{
+			get { return this.TabControl != null && this.TabControl.SelectedTab == this; }
+			set
+			{
+				if (value && this.TabControl != null)
+					this.TabControl.SelectedTab = this;
+			}
+		}
+
 		public override string ToString()
 		{
 			return this.Text;

@@ -16,5 +16,7 @@ namespace Infragistics.Win.UltraWinTabControl
 		Office2003,
 		ExcelFlat,
 		Office2007TransperantOnGlass,
+		VisualStudio2008,
+		Office2007Ribbon,
 	}
 }

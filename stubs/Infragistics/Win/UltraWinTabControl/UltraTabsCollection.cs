@@ -40,6 +40,15 @@ namespace Infragistics.Win.UltraWinTabControl
 			return this.tabs.IndexOf(tab);
 		}
 
+		/// <summary>Adds a tab of the key and text, with a page of its own.</summary>
+		public UltraTab Add(string key, string text)
+		{
+			UltraTab tab = new UltraTab { Key = key, Text = text, TabPage = new UltraTabPageControl() };
+			this.owner.Controls.Add(tab.TabPage);
+			this.AddRange(new UltraTab[] { tab });
+			return tab;
+		}
+
 		public void AddRange(UltraTab[] tabs)
 		{
 			foreach (UltraTab tab in tabs)

@@ -4,6 +4,8 @@ namespace Infragistics.Win.UltraWinTabControl
 	public enum ViewStyle
 	{
 		Default,
-		Office2003
+		Office2003,
+		VisualStudio2005,
+		Office2007,
 	}
 }

@@ -11,6 +11,17 @@ namespace Infragistics.Win.UltraWinTabs
 		FirstLast = 2,
 		NextPagePreviousPage = 4,
 		Thumb = 8,
-		Default = 16
+		Default = 16,
+		NextPrevTabs = NextPrevious,
+		FirstLastTab = FirstLast,
+		NextPrevPages = NextPagePreviousPage,
+		ThumbBar = Thumb,
+		NextPrevTab = NextPrevious,
+		NextPrevPage = NextPagePreviousPage,
+		Previous = 32,
+		Next = 64,
+		First = 128,
+		Last = 256,
+		DropDownMenu = 512
 	}
 }

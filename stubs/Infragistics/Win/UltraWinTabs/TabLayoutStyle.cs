@@ -4,6 +4,9 @@ namespace Infragistics.Win.UltraWinTabs
 	public enum TabLayoutStyle
 	{
 		Default,
-		SingleRowJustified
+		SingleRowJustified,
+		MultiRowAutoSize,
+		ScrollingAndDropdown,
+		SingleRowFixed
 	}
 }

@@ -3,6 +3,7 @@ namespace Infragistics.Win.UltraWinTabs
 {
 	public enum TextOrientation
 	{
-		Horizontal
+		Horizontal,
+		HorizontalWithFlow,
 	}
 }

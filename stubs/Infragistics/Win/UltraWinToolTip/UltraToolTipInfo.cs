@@ -3,6 +3,20 @@ namespace Infragistics.Win.UltraWinToolTip
 {
 	public class UltraToolTipInfo
 	{
+		public UltraToolTipInfo()
+		{
+		}
+
+		public UltraToolTipInfo(string toolTipText, ToolTipImage toolTipImage, string toolTipTitle, DefaultableBoolean enabled)
+		{
+			this.ToolTipText = toolTipText;
+			this.ToolTipImage = toolTipImage;
+			this.ToolTipTitle = toolTipTitle;
+			this.Enabled = enabled;
+		}
+
+		public ToolTipImage ToolTipImage { get; set; }
+		public DefaultableBoolean Enabled { get; set; }
 		public Infragistics.Win.ToolTipTextStyle ToolTipTextStyle { get; set; }
 		public string ToolTipTextFormatted { get; set; }
 		public string ToolTipText { get; set; }

@@ -7,7 +7,11 @@ namespace Infragistics.Win.UltraWinToolbars
 		{
 			this.ToolAreaLeft = new ApplicationMenuArea(manager);
 			this.ToolAreaRight = new ApplicationMenuArea(manager);
+			this.FooterToolbar = new ApplicationMenuFooterToolbar(manager);
 		}
+
+		/// <summary>The toolbar along the bottom of the menu.</summary>
+		public ApplicationMenuFooterToolbar FooterToolbar { get; private set; }
 
 		public ApplicationMenuArea ToolAreaLeft { get; private set; }
 		public ApplicationMenuArea ToolAreaRight { get; private set; }

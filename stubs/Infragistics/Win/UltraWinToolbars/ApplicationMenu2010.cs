@@ -14,6 +14,18 @@ namespace Infragistics.Win.UltraWinToolbars
 		public Infragistics.Win.Notifications.NotificationBadgeSettings NotificationBadgeSettings { get; } = new Infragistics.Win.Notifications.NotificationBadgeSettings();
 		public ApplicationMenu2010DisplayStyle DisplayStyle { get; set; }
 
+		private Appearance headerAppearance;
+
+		/// <summary>The appearance of the menu's header, made on first use.</summary>
+		public Appearance HeaderAppearance
+		{
+			get { return this.headerAppearance ?? (this.headerAppearance = new Appearance()); }
+			set { this.headerAppearance = value; }
+		}
+
+		/// <summary>The area right of the navigation menu that shows the active tool's content.</summary>
+		public ApplicationMenu2010ContentArea ContentArea { get; } = new ApplicationMenu2010ContentArea();
+
 		/// <summary>The manager whose ribbon holds the menu.</summary>
 		internal UltraToolbarsManager Manager { get; set; }
 

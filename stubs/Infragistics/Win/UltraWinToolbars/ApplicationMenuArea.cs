@@ -10,5 +10,7 @@ namespace Infragistics.Win.UltraWinToolbars
 
 		/// <summary>The tools the area shows (instances of the manager's tools).</summary>
 		public ToolsCollection Tools { get; private set; }
+
+		public ApplicationMenuAreaSettings Settings { get; } = new ApplicationMenuAreaSettings();
 	}
 }

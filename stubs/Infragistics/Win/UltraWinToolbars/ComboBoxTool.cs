@@ -1,7 +1,7 @@
 // Stand-in for the vendor control library (not its code): a tool with a drop-down list of values; choosing one raises the manager's ToolValueChanged.
 namespace Infragistics.Win.UltraWinToolbars
 {
-	public class ComboBoxTool : ToolBase
+	public class ComboBoxTool : TextBoxTool
 	{
 		private int selectedIndex = -1;
 
@@ -9,7 +9,16 @@ namespace Infragistics.Win.UltraWinToolbars
 		{
 		}
 
-		public ValueList ValueList { get; set; }
+		public DropDownStyle DropDownStyle { get; set; }
+
+		private ValueList valueList;
+
+		/// <summary>The tool's list of values, made on first use.</summary>
+		public ValueList ValueList
+		{
+			get { return this.valueList ?? (this.valueList = new ValueList()); }
+			set { this.valueList = value; }
+		}
 
 		/// <summary>The index of the chosen item (-1 for none); a change raises the manager's ToolValueChanged.</summary>
 		public int SelectedIndex
@@ -28,7 +37,7 @@ namespace Infragistics.Win.UltraWinToolbars
 		private string text;
 
 		/// <summary>The text in the tool's edit portion (the chosen item's text until other text is set); a change raises the manager's ToolValueChanged.</summary>
-		public string Text
+		public override string Text
 		{
 			get
 			{

@@ -10,6 +10,12 @@ namespace Infragistics.Win.UltraWinToolbars
 			this.Key = key;
 		}
 
+		public ContextualTabGroup(string key, string caption)
+			: this(key)
+		{
+			this.Caption = caption;
+		}
+
 		public string Key { get; set; }
 		public string Caption { get; set; }
 		public Color BaseColor { get; set; }

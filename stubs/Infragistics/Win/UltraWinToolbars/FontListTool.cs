@@ -1,7 +1,7 @@
 // Stand-in for the vendor control library (not its code): a tool with a drop-down list of font names.
 namespace Infragistics.Win.UltraWinToolbars
 {
-	public class FontListTool : ToolBase
+	public class FontListTool : TextBoxTool
 	{
 		public FontListTool(string key) : base(key)
 		{
@@ -24,7 +24,7 @@ namespace Infragistics.Win.UltraWinToolbars
 		}
 
 		/// <summary>The chosen font name as text.</summary>
-		public string Text
+		public override string Text
 		{
 			get { return this.value == null ? string.Empty : this.value.ToString(); }
 			set { this.Value = value; }

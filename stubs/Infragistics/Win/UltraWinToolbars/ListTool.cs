@@ -16,5 +16,7 @@ namespace Infragistics.Win.UltraWinToolbars
 
 		/// <summary>The item clicked last.</summary>
 		public ListToolItem SelectedItem { get; set; }
+
+		public bool DisplayCheckmark { get; set; } = true;
 	}
 }

@@ -11,5 +11,15 @@ namespace Infragistics.Win.UltraWinToolbars
 
 		public string Key { get; private set; }
 		public string Text { get; set; }
+		public bool Enabled { get; set; } = true;
+
+		private Appearance appearance;
+
+		/// <summary>The item's appearance, made on first use.</summary>
+		public Appearance Appearance
+		{
+			get { return this.appearance ?? (this.appearance = new Appearance()); }
+			set { this.appearance = value; }
+		}
 	}
 }

@@ -28,6 +28,11 @@ namespace Infragistics.Win.UltraWinToolbars
 			return this.items.Exists(i => i.Key == key);
 		}
 
+		public void Clear()
+		{
+			this.items.Clear();
+		}
+
 		public ListToolItem Add(string key, string text)
 		{
 			return this.Insert(this.items.Count, key, text);

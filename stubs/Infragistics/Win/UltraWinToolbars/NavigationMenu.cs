@@ -22,6 +22,7 @@ namespace Infragistics.Win.UltraWinToolbars
 		{
 			get { return this.NonInheritedTools; }
 		}
+		public ApplicationMenu2010ItemSettings Settings { get; } = new ApplicationMenu2010ItemSettings();
 		public Border3DSide BorderSides { get; set; } = Border3DSide.All;
 		public UIElementBorderStyle BorderStyle { get; set; }
 

@@ -4,5 +4,6 @@ namespace Infragistics.Win.UltraWinToolbars
 	public class PopupMenuSettings
 	{
 		public DefaultableBoolean IsSideStripVisible { get; set; }
+		public PopupStyle PopupStyle { get; set; }
 	}
 }

@@ -18,6 +18,8 @@ namespace Infragistics.Win.UltraWinToolbars
 		/// <summary>The tools its context menu offers to add.</summary>
 		public ToolsCollection ContextMenuTools { get; private set; }
 
+		public QuickAccessToolbarLocation Location { get; set; }
+
 		public Infragistics.Win.Notifications.NotificationBadgeSettings NotificationBadgeSettings { get; } = new Infragistics.Win.Notifications.NotificationBadgeSettings();
 
 		/// <summary>The tools the toolbar shows.</summary>

@@ -12,6 +12,26 @@ namespace Infragistics.Win.UltraWinToolbars
 			this.QuickAccessToolbar = new QuickAccessToolbar(manager);
 			this.ApplicationMenu2010.NavigationMenu.NonInheritedTools.LookupManager = manager;
 			this.ApplicationMenu2010.Manager = manager;
+			this.manager = manager;
+		}
+
+		private readonly UltraToolbarsManager manager;
+		private RibbonTab selectedTab;
+
+		/// <summary>The tab whose groups the ribbon shows; a change raises the manager's BeforeRibbonTabSelected (which can cancel it) and AfterRibbonTabSelected.</summary>
+		public RibbonTab SelectedTab
+		{
+			get { return this.selectedTab; }
+			set
+			{
+				if (value == this.selectedTab)
+					return;
+				if (this.manager != null && this.manager.OnBeforeRibbonTabSelected(value))
+					return;
+				this.selectedTab = value;
+				if (this.manager != null)
+					this.manager.OnAfterRibbonTabSelected(value);
+			}
 		}
 
 		public string Caption { get; set; }
@@ -29,6 +49,41 @@ namespace Infragistics.Win.UltraWinToolbars
 		}
 
 		public ContextualTabGroupsCollection NonInheritedContextualTabGroups { get; } = new ContextualTabGroupsCollection();
+
+		/// <summary>The ribbon's contextual tab groups (the stand-in inherits none, so its own).</summary>
+		public ContextualTabGroupsCollection ContextualTabGroups
+		{
+			get { return this.NonInheritedContextualTabGroups; }
+		}
+
+		/// <summary>What shows the ribbon's and quick access toolbar's customization dialog (none: they cannot be customized).</summary>
+		public Infragistics.Win.SupportDialogs.RibbonCustomizationProvider.IRibbonCustomizationProvider RibbonCustomizationProvider { get; set; }
+
+		public string FileMenuButtonCaption { get; set; }
+		public bool IsMinimized { get; set; }
+
+		private Appearance fileMenuButtonAppearance;
+		private Appearance fileMenuButtonActiveAppearance;
+		private Appearance fileMenuButtonHotTrackAppearance;
+
+		/// <summary>The file menu button's appearances, made on first use.</summary>
+		public Appearance FileMenuButtonAppearance
+		{
+			get { return this.fileMenuButtonAppearance ?? (this.fileMenuButtonAppearance = new Appearance()); }
+			set { this.fileMenuButtonAppearance = value; }
+		}
+
+		public Appearance FileMenuButtonActiveAppearance
+		{
+			get { return this.fileMenuButtonActiveAppearance ?? (this.fileMenuButtonActiveAppearance = new Appearance()); }
+			set { this.fileMenuButtonActiveAppearance = value; }
+		}
+
+		public Appearance FileMenuButtonHotTrackAppearance
+		{
+			get { return this.fileMenuButtonHotTrackAppearance ?? (this.fileMenuButtonHotTrackAppearance = new Appearance()); }
+			set { this.fileMenuButtonHotTrackAppearance = value; }
+		}
 		public FileMenuStyle FileMenuStyle { get; set; }
 		public ApplicationMenu2010 ApplicationMenu2010 { get; } = new ApplicationMenu2010();
 	}

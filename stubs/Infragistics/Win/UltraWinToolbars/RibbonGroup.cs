@@ -23,6 +23,24 @@ namespace Infragistics.Win.UltraWinToolbars
 
 		public string Key { get; private set; }
 		public string Caption { get; set; }
+		/// <summary>The letters that pick it from the keyboard when key tips show.</summary>
+		public string KeyTip { get; set; }
+		/// <summary>The key of the tool shown as the group's dialog box launcher.</summary>
+		public string DialogBoxLauncherKey { get; set; }
+		public RibbonGroupLayoutAlignment LayoutAlignment { get; set; }
+
+		/// <summary>Whether the group was put on the quick access toolbar.</summary>
+		internal bool IsOnQuickAccessToolbar { get; private set; }
+
+		/// <summary>Puts the group on the ribbon's quick access toolbar (raises the manager's QuickAccessToolbarModified).</summary>
+		public void AddToQuickAccessToolbar()
+		{
+			if (this.IsOnQuickAccessToolbar)
+				return;
+			this.IsOnQuickAccessToolbar = true;
+			if (this.Tools.LookupManager != null)
+				this.Tools.LookupManager.OnQuickAccessToolbarModified(QuickAccessToolbarChangeType.ToolAdded, null);
+		}
 		public RibbonGroupToolLayoutDirection LayoutDirection { get; set; }
 		public RibbonToolSize PreferredToolSize { get; set; }
 		public RibbonGroupSettings Settings { get; } = new RibbonGroupSettings();

@@ -39,6 +39,17 @@ namespace Infragistics.Win.UltraWinToolbars
 			}
 		}
 
+		public RibbonGroup this[string key]
+		{
+			get
+			{
+				foreach (RibbonGroup group in this)
+					if (group.Key == key)
+						return group;
+				throw new System.Collections.Generic.KeyNotFoundException("No ribbon group with the key '" + key + "'.");
+			}
+		}
+
 		public RibbonGroup Add(string key)
 		{
 			RibbonGroup group = new RibbonGroup(key, this.manager);

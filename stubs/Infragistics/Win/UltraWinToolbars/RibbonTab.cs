@@ -23,7 +23,11 @@ namespace Infragistics.Win.UltraWinToolbars
 
 		public string Key { get; private set; }
 		public string Caption { get; set; }
+		/// <summary>The letters that pick it from the keyboard when key tips show.</summary>
+		public string KeyTip { get; set; }
 		public string ContextualTabGroupKey { get; set; }
+		/// <summary>The contextual tab group the tab is shown in.</summary>
+		public ContextualTabGroup ContextualTabGroup { get; set; }
 		public Infragistics.Win.Notifications.NotificationBadgeSettings NotificationBadgeSettings { get; } = new Infragistics.Win.Notifications.NotificationBadgeSettings();
 		public RibbonGroupCollection Groups { get; private set; }
 	}

@@ -6,11 +6,14 @@ namespace Infragistics.Win.UltraWinToolbars
 		private readonly AppearancesSmall appearancesSmall = new AppearancesSmall();
 
 		public string Caption { get; set; }
+		/// <summary>The letters that pick it from the keyboard when key tips show.</summary>
+		public string KeyTip { get; set; }
 		public bool Visible { get; set; } = true;
 		public bool Enabled { get; set; } = true;
 		public object Tag { get; set; }
 		public string ToolTipText { get; set; }
 		public string ToolTipTitle { get; set; }
+		public string ToolTipTextFormatted { get; set; }
 		public string Category { get; set; }
 		public string NotificationBadgeText { get; set; }
 		/// <summary>Whether the tool is listed among the popular commands of the customize dialog.</summary>

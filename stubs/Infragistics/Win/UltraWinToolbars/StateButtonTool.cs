@@ -1,7 +1,7 @@
 // Stand-in for the vendor control library (not its code): a button tool that stays down (checked) until clicked again or, in an option set, until another tool of the set is checked.
 namespace Infragistics.Win.UltraWinToolbars
 {
-	public class StateButtonTool : ToolBase
+	public class StateButtonTool : ButtonTool
 	{
 		public StateButtonMenuDisplayStyle MenuDisplayStyle { get; set; }
 		public StateButtonTool(string key) : base(key)

@@ -6,5 +6,14 @@ namespace Infragistics.Win.UltraWinToolbars
 		public TextBoxTool(string key) : base(key)
 		{
 		}
+
+		private string text;
+
+		/// <summary>The text in the tool's edit portion.</summary>
+		public virtual string Text
+		{
+			get { return this.text ?? string.Empty; }
+			set { this.text = value; }
+		}
 	}
 }

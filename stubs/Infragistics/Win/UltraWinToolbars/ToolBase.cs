@@ -31,6 +31,18 @@ namespace Infragistics.Win.UltraWinToolbars
 			get { return this.instanceProps; }
 		}
 
+		/// <summary>The menu strip item the tool is shown as (set by the dock area that shows it).</summary>
+		internal System.Windows.Forms.ToolStripItem ShownItem { get; set; }
+
+		/// <summary>The tool's element where it is shown (its item's bounds in the dock area's strip), null while it is not shown.</summary>
+		public UIElement UIElement
+		{
+			get { return this.ShownItem == null || this.ShownItem.Owner == null ? null : new ShownToolUIElement(this.ShownItem); }
+		}
+
+		/// <summary>The image the user gave the tool (kept as set).</summary>
+		public System.Drawing.Image CustomizedImage { get; set; }
+
 		public string ForceApplyResources { get; set; }
 		public object Tag { get; set; }
 	}

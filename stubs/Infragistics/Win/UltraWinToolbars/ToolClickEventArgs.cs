@@ -11,5 +11,15 @@ namespace Infragistics.Win.UltraWinToolbars
 		}
 
 		public ToolBase Tool { get; private set; }
+
+		/// <summary>The list tool's item that was clicked (its selected item), null for other tools.</summary>
+		public ListToolItem ListToolItem
+		{
+			get
+			{
+				ListTool listTool = this.Tool as ListTool;
+				return listTool == null ? null : listTool.SelectedItem;
+			}
+		}
 	}
 }

@@ -5,5 +5,6 @@ namespace Infragistics.Win.UltraWinToolbars
 	{
 		Default,
 		ImageAndText,
+		TextOnlyAlways,
 	}
 }

@@ -57,16 +57,22 @@ namespace Infragistics.Win.UltraWinToolbars
 		{
 			get
 			{
-				ToolBase tool = this.tools.Find(t => t.Key == key);
+				ToolBase tool = this.tools.Find(t => SameKey(t.Key, key));
 				if (tool == null)
 					throw new KeyNotFoundException("No tool with the key '" + key + "'.");
 				return tool;
 			}
 		}
 
+		/// <summary>Keys match without regard to case.</summary>
+		private static bool SameKey(string a, string b)
+		{
+			return string.Equals(a, b, System.StringComparison.OrdinalIgnoreCase);
+		}
+
 		public bool Exists(string key)
 		{
-			return this.tools.Exists(t => t.Key == key);
+			return this.tools.Exists(t => SameKey(t.Key, key));
 		}
 
 		public void Add(ToolBase tool)

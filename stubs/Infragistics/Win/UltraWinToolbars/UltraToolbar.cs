@@ -15,6 +15,7 @@ namespace Infragistics.Win.UltraWinToolbars
 		public string Text { get; set; }
 		public int DockedColumn { get; set; }
 		public int DockedRow { get; set; }
+		public System.Drawing.Size FloatingSize { get; set; }
 		public DockedPosition DockedPosition { get; set; }
 		public bool IsMainMenuBar { get; set; }
 

@@ -43,6 +43,7 @@ namespace Infragistics.Win.UltraWinToolbars
 					ToolsCollection tools = this.ToolbarsManager.Tools;
 					ToolBase tool = tools.Exists(instance.Key) ? tools[instance.Key] : instance;
 					ToolStripMenuItem item = new ToolStripMenuItem(tool.SharedProps.Caption ?? tool.Key);
+					tool.ShownItem = item;
 					if (tool is PopupMenuTool)
 					{
 						string key = tool.Key;

@@ -15,6 +15,15 @@ namespace Infragistics.Win.UltraWinToolbars
 		public event BeforeToolDropdownEventHandler BeforeToolDropdown;
 		public event ToolClickEventHandler ToolClick;
 
+		/// <summary>Raised when a tool's dropdown closes (a context menu given to SetContextMenuUltra).</summary>
+		public event ToolDropdownEventHandler AfterToolCloseup;
+
+		internal void OnAfterToolCloseup(ToolBase tool)
+		{
+			if (this.AfterToolCloseup != null)
+				this.AfterToolCloseup(this, new ToolDropdownEventArgs(tool));
+		}
+
 		/// <summary>Raised before the ribbon's application menu shows (its DropDown()).</summary>
 		public event System.EventHandler<BeforeApplicationMenu2010DisplayedEventArgs> BeforeApplicationMenu2010Displayed;
 
@@ -25,10 +34,54 @@ namespace Infragistics.Win.UltraWinToolbars
 		}
 		public event ToolEventHandler ToolValueChanged;
 
+		// Ribbon, application menu and gallery events (the stand-in raises them where its ribbon's state changes in code).
+		public event EventHandler<BeforeRibbonTabSelectedEventArgs> BeforeRibbonTabSelected;
+		public event EventHandler<RibbonTabEventArgs> AfterRibbonTabSelected;
+		public event EventHandler<BeforeRibbonTabDropDownEventArgs> BeforeRibbonTabDropDown;
+		public event EventHandler<RibbonTabEventArgs> AfterRibbonTabDropDown;
+		public event EventHandler<RibbonTabEventArgs> AfterRibbonTabCloseUp;
+		public event EventHandler<BeforeRibbonGroupDropDownEventArgs> BeforeRibbonGroupDropDown;
+		public event EventHandler<RibbonGroupEventArgs> AfterRibbonGroupDropDown;
+		public event EventHandler<RibbonGroupEventArgs> AfterRibbonGroupCloseUp;
+		public event CancelEventHandler BeforeApplicationMenuDropDown;
+		public event EventHandler AfterApplicationMenuDropDown;
+		public event EventHandler AfterApplicationMenuCloseUp;
+		public event EventHandler<BeforeToolbarListDropdownEventArgs> BeforeToolbarListDropdown;
+		public event EventHandler<GalleryToolFilterChangeEventArgs> GalleryToolFilterChange;
+		public event EventHandler<QuickAccessToolbarModifiedEventArgs> QuickAccessToolbarModified;
+		public event ToolDropdownEventHandler AfterToolDropdown;
+
+		/// <summary>Raises BeforeRibbonTabSelected; true when a handler cancelled the selection.</summary>
+		internal bool OnBeforeRibbonTabSelected(RibbonTab tab)
+		{
+			BeforeRibbonTabSelectedEventArgs e = new BeforeRibbonTabSelectedEventArgs(tab);
+			if (this.BeforeRibbonTabSelected != null)
+				this.BeforeRibbonTabSelected(this, e);
+			return e.Cancel;
+		}
+
+		internal void OnAfterRibbonTabSelected(RibbonTab tab)
+		{
+			if (this.AfterRibbonTabSelected != null)
+				this.AfterRibbonTabSelected(this, new RibbonTabEventArgs(tab));
+		}
+
+		internal void OnGalleryToolFilterChange(PopupGalleryTool galleryTool, object filter)
+		{
+			if (this.GalleryToolFilterChange != null)
+				this.GalleryToolFilterChange(this, new GalleryToolFilterChangeEventArgs(galleryTool, filter));
+		}
+
+		internal void OnQuickAccessToolbarModified(QuickAccessToolbarChangeType changeType, ToolBase tool)
+		{
+			if (this.QuickAccessToolbarModified != null)
+				this.QuickAccessToolbarModified(this, new QuickAccessToolbarModifiedEventArgs(changeType, tool));
+		}
+
 		/// <summary>Raised when a tool's value changes (a combo box tool's chosen item).</summary>
 		internal void RaiseToolValueChanged(ToolBase tool)
 		{
-			if (this.ToolValueChanged != null)
+			if (this.ToolValueChanged != null && this.EventManager.IsEnabled(ToolbarEventIds.ToolValueChanged))
 				this.ToolValueChanged(this, new ToolEventArgs(tool));
 		}
 
@@ -71,6 +124,18 @@ namespace Infragistics.Win.UltraWinToolbars
 		public IUIElementCreationFilter CreationFilter { get; set; }
 		public IUIElementDrawFilter DrawFilter { get; set; }
 		public Size ImageSizeSmall { get; set; }
+		/// <summary>The image lists that integer tool images index.</summary>
+		public ImageList ImageListLarge { get; set; }
+		public ImageList ImageListSmall { get; set; }
+
+		/// <summary>Layout is held off between these (the stand-in lays nothing out).</summary>
+		public void BeginUpdate()
+		{
+		}
+
+		public void EndUpdate()
+		{
+		}
 		public Color ImageTransparentColor { get; set; }
 
 		private readonly OptionSetCollection optionSets = new OptionSetCollection();
@@ -99,6 +164,11 @@ namespace Infragistics.Win.UltraWinToolbars
 		{
 			ContextMenuStrip menu = new ContextMenuStrip();
 			menu.Opening += (sender, e) => e.Cancel = !this.FillMenu(menu, popupMenuKey);
+			menu.Closed += (sender, e) =>
+			{
+				if (this.tools.Exists(popupMenuKey))
+					this.OnAfterToolCloseup(this.tools[popupMenuKey]);
+			};
 			control.ContextMenuStrip = menu;
 		}
 
@@ -157,7 +227,19 @@ namespace Infragistics.Win.UltraWinToolbars
 				item.Click += (sender, args) => this.ClickTool(tool);
 				menu.Items.Add(item);
 			}
+			this.OnPopupMenuCreated(menu, popup);
 			return true;
+		}
+
+		/// <summary>The creation filter sees the client area element of each popup menu that drops down.</summary>
+		private void OnPopupMenuCreated(ToolStripDropDownMenu menu, PopupMenuTool popup)
+		{
+			if (this.CreationFilter == null)
+				return;
+			PopupMenuClientAreaUIElement element = new PopupMenuClientAreaUIElement(menu, popup);
+			element.Rect = new Rectangle(Point.Empty, menu.GetPreferredSize(Size.Empty));
+			this.CreationFilter.BeforeCreateChildElements(element);
+			this.CreationFilter.AfterCreateChildElements(element);
 		}
 
 		// One item for each MDI child of the form the manager docks in; a click activates it.
@@ -189,6 +271,7 @@ namespace Infragistics.Win.UltraWinToolbars
 			{
 				ListToolItem selected = listItem;
 				ToolStripMenuItem item = new ToolStripMenuItem(listItem.Text ?? listItem.Key);
+				item.Enabled = listItem.Enabled;
 				item.Click += (sender, args) =>
 				{
 					listTool.SelectedItem = selected;
@@ -251,9 +334,33 @@ namespace Infragistics.Win.UltraWinToolbars
 			return found.Length > 0 ? found[0] : null;
 		}
 
+		/// <summary>Raised when the item under the mouse in a gallery changes (the item is null when the gallery is left).</summary>
+		public event GalleryToolItemEventHandler GalleryToolActiveItemChange;
+
+		/// <summary>Raised when an item of a gallery is clicked, after the gallery selects it.</summary>
+		public event GalleryToolItemEventHandler GalleryToolItemClick;
+
+		/// <summary>Does what moving the mouse onto the item of the gallery (or off the gallery, with a null item) does.</summary>
+		internal void ActivateGalleryItem(PopupGalleryTool gallery, GalleryToolItem item)
+		{
+			if (this.GalleryToolActiveItemChange != null)
+				this.GalleryToolActiveItemChange(this, new GalleryToolItemEventArgs(gallery, item));
+		}
+
+		/// <summary>Does what a click on the item of the gallery does: the gallery selects it and GalleryToolItemClick is raised.</summary>
+		internal void ClickGalleryItem(PopupGalleryTool gallery, GalleryToolItem item)
+		{
+			gallery.SelectedItemKey = item.Key;
+			if (this.GalleryToolItemClick != null)
+				this.GalleryToolItemClick(this, new GalleryToolItemEventArgs(gallery, item));
+		}
+
+		/// <summary>Switches the manager's events on and off.</summary>
+		public UltraToolbarsEventManager EventManager { get; } = new UltraToolbarsEventManager();
+
 		protected virtual void OnToolClick(ToolClickEventArgs e)
 		{
-			if (this.ToolClick != null)
+			if (this.ToolClick != null && this.EventManager.IsEnabled(ToolbarEventIds.ToolClick))
 				this.ToolClick(this, e);
 		}
 	}

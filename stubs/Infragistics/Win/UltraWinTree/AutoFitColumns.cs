@@ -6,5 +6,7 @@ namespace Infragistics.Win.UltraWinTree
 		Default,
 		None,
 		ResizeAllColumns,
+		All,
+		Disabled = None,
 	}
 }

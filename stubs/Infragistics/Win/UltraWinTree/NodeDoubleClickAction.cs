@@ -6,5 +6,6 @@ namespace Infragistics.Win.UltraWinTree
 		Default,
 		None,
 		ToggleExpansion,
+		ToggleExpansionWhenExpansionIndicatorVisible,
 	}
 }

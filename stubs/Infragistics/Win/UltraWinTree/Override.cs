@@ -7,6 +7,7 @@ namespace Infragistics.Win.UltraWinTree
 	[Serializable]
 	public class Override
 	{
+		public UltraTreeColumnSet ColumnSet { get; set; }
 		private Appearance nodeAppearance;
 
 		public DefaultableBoolean AllowCopy { get; set; }
@@ -28,6 +29,7 @@ namespace Infragistics.Win.UltraWinTree
 		public int MaxLabelHeight { get; set; }
 		public int NodeSpacingBefore { get; set; }
 		public int NodeSpacingAfter { get; set; }
+		public SortType Sort { get; set; }
 		public UIElementBorderStyle BorderStyleNode { get; set; }
 		/// <summary>Whether nodes show and edit their text through their Editor.</summary>
 		public DefaultableBoolean UseEditor { get; set; }

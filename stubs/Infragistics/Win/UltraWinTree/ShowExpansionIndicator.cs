@@ -4,6 +4,9 @@ namespace Infragistics.Win.UltraWinTree
 	public enum ShowExpansionIndicator
 	{
 		Default,
-		CheckOnExpand
+		CheckOnExpand,
+		Always,
+		Never,
+		CheckOnDisplay
 	}
 }

@@ -6,6 +6,7 @@ namespace Infragistics.Win.UltraWinTree
 {
 	public class TreeNodesCollection : IEnumerable<UltraTreeNode>
 	{
+		public UltraTreeColumnSet ColumnSetResolved { get; internal set; }
 		private readonly List<UltraTreeNode> nodes = new List<UltraTreeNode>();
 
 		private readonly UltraTree tree;

@@ -3,6 +3,7 @@ namespace Infragistics.Win.UltraWinTree
 {
 	public class UltraTreeColumnSettings
 	{
+		public ShowBandNodes ShowBandNodes { get; set; }
 		private readonly UltraTreeColumnSet rootColumnSet = new UltraTreeColumnSet();
 		private Appearance cellAppearance;
 

@@ -7,6 +7,10 @@ namespace Infragistics.Win.UltraWinTree
 {
 	public class UltraTreeNode
 	{
+		public string BandName { get; internal set; }
+		public bool IsBandNode { get { return false; } }
+		public object DataKey { get; set; }
+		public object ListObject { get; internal set; }
 		private TreeNodesCollection nodes;
 		private Override nodeOverride;
 		private CheckState checkedState = CheckState.Unchecked;
@@ -33,8 +37,23 @@ namespace Infragistics.Win.UltraWinTree
 		public string Text { get; set; }
 		public string ForceApplyResources { get; set; }
 		public object Tag { get; set; }
+
+		/// <summary>Whether the node (and so its child nodes) is shown.</summary>
+		public bool Visible { get; set; } = true;
 		public AllowCellEdit AllowCellEdit { get; set; }
-		public bool Expanded { get; set; }
+		private bool expanded;
+
+		/// <summary>Expanding raises the tree's BeforeExpand first; a cancel leaves the node collapsed.</summary>
+		public bool Expanded
+		{
+			get { return this.expanded; }
+			set
+			{
+				if (value && !this.expanded && this.Control != null && this.Control.OnBeforeExpand(this))
+					return;
+				this.expanded = value;
+			}
+		}
 		public Rectangle Bounds { get; internal set; }
 
 		private Dictionary<UltraTreeNodeColumn, object> cellValues;
@@ -58,9 +77,20 @@ namespace Infragistics.Win.UltraWinTree
 		}
 
 		/// <summary>The column set the node shows: the tree's root column set.</summary>
+		/// <summary>The node's own override's column set, else its level's, else the one its bound nodes collection was given, else the tree's root column set.</summary>
 		public UltraTreeColumnSet DisplayColumnSetResolved
 		{
-			get { return this.Control != null ? this.Control.ColumnSettings.RootColumnSet : null; }
+			get
+			{
+				if (this.HasOverride && this.Override.ColumnSet != null)
+					return this.Override.ColumnSet;
+				Override levelOverride = this.Control != null ? this.Control.NodeLevelOverrides.Find(this.Level) : null;
+				if (levelOverride != null && levelOverride.ColumnSet != null)
+					return levelOverride.ColumnSet;
+				if (this.ParentNodesCollection != null && this.ParentNodesCollection.ColumnSetResolved != null)
+					return this.ParentNodesCollection.ColumnSetResolved;
+				return this.Control != null ? this.Control.ColumnSettings.RootColumnSet : null;
+			}
 		}
 
 		private ImagesCollection leftImages;

@@ -3,6 +3,7 @@ namespace Infragistics.Win.UltraWinTree
 {
 	public class UltraTreeNodeCell
 	{
+		public void ResetAppearance() { /* drops the cell's own appearance */ this.appearance = null; }
 		private Appearance appearance;
 
 		internal UltraTreeNodeCell(UltraTreeNode node, UltraTreeNodeColumn column)

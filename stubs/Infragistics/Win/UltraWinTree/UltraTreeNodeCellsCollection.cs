@@ -13,6 +13,19 @@ namespace Infragistics.Win.UltraWinTree
 			this.node = node;
 		}
 
+		/// <summary>The cell of the column of the key in the node's column set.</summary>
+		public UltraTreeNodeCell this[string key]
+		{
+			get
+			{
+				UltraTreeColumnSet columnSet = this.node.DisplayColumnSetResolved;
+				UltraTreeNodeColumn column = columnSet == null ? null : columnSet.Columns[key];
+				if (column == null)
+					throw new System.ArgumentException("No column with the key '" + key + "'.", "key");
+				return this[column];
+			}
+		}
+
 		public UltraTreeNodeCell this[UltraTreeNodeColumn column]
 		{
 			get

@@ -6,6 +6,12 @@ namespace Infragistics.Win.UltraWinTree
 {
 	public class UltraTreeNodeColumn
 	{
+		public Appearance CellAppearance { get { return this.cellAppearance ?? (this.cellAppearance = new Appearance()); } set { this.cellAppearance = value; } }
+		private Appearance cellAppearance = null;
+		public string Format { get; set; }
+		public IValueList ValueList { get; set; }
+		public void PerformAutoResize() { /* a plain stand-in: the column keeps its width */ }
+		public void PerformAutoResize(ColumnAutoSizeMode autoSizeMode) { /* a plain stand-in: the column keeps its width */ }
 		private ColumnSettingsResolved settingsResolved;
 		private ColumnMetrics metrics;
 		private CellLayoutItem cellLayoutItem;

@@ -4,7 +4,7 @@ using System.Collections.Generic;
 
 namespace Infragistics.Win.UltraWinTree
 {
-	public class UltraTreeNodeColumnsCollection : IEnumerable<UltraTreeNodeColumn>
+	public class UltraTreeNodeColumnsCollection : TreeColumnsCollection, IEnumerable<UltraTreeNodeColumn>
 	{
 		private readonly List<UltraTreeNodeColumn> columns = new List<UltraTreeNodeColumn>();
 		private readonly UltraTreeColumnSet columnSet;
@@ -24,9 +24,10 @@ namespace Infragistics.Win.UltraWinTree
 			get { return this.columns[index]; }
 		}
 
+		/// <summary>The column of the key (keys match whatever their case).</summary>
 		public UltraTreeNodeColumn this[string key]
 		{
-			get { return this.columns.Find(c => c.Key == key); }
+			get { return this.columns.Find(c => string.Equals(c.Key, key, System.StringComparison.OrdinalIgnoreCase)); }
 		}
 
 		public UltraTreeNodeColumn Add(string key)
@@ -42,6 +43,12 @@ namespace Infragistics.Win.UltraWinTree
 			this.columns.Add(column);
 		}
 
+		/// <summary>Takes the column out of the set (a column the set does not hold, or null, changes nothing).</summary>
+		public void Remove(UltraTreeNodeColumn column)
+		{
+			this.columns.Remove(column);
+		}
+
 		public void Clear()
 		{
 			this.columns.Clear();
@@ -52,9 +59,14 @@ namespace Infragistics.Win.UltraWinTree
 			return this.columns.IndexOf(column);
 		}
 
-		public IEnumerator<UltraTreeNodeColumn> GetEnumerator()
+		public TreeColumnsCollection.UltraTreeNodeColumnEnumerator GetEnumerator()
 		{
-			return this.columns.GetEnumerator();
+			return new TreeColumnsCollection.UltraTreeNodeColumnEnumerator(this.columns);
+		}
+
+		IEnumerator<UltraTreeNodeColumn> IEnumerable<UltraTreeNodeColumn>.GetEnumerator()
+		{
+			return this.GetEnumerator();
 		}
 
 		IEnumerator IEnumerable.GetEnumerator()

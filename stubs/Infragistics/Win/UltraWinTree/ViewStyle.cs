@@ -7,5 +7,6 @@ namespace Infragistics.Win.UltraWinTree
 		Standard,
 		OutlookExpress,
 		FreeForm,
+		CrossTabView,
 	}
 }

@@ -60,5 +60,43 @@ namespace Infragistics.Math
             double mean = Mean(x);
             return values.Select(v => System.Math.Abs(v - mean)).Sum() / values.Length;
         }
+
+        public static double Round(double x)
+        {
+            return System.Math.Round(x);
+        }
+
+        // NaN for a negative number.
+        public static double Sqrt(double x)
+        {
+            return System.Math.Sqrt(x);
+        }
+
+        public static double Abs(double x)
+        {
+            return System.Math.Abs(x);
+        }
+
+        // A whole number is even or odd; a fraction is neither.
+        public static bool IsEven(double x)
+        {
+            return x % 2 == 0;
+        }
+
+        public static bool IsOdd(double x)
+        {
+            return System.Math.Abs(x % 2) == 1;
+        }
+
+        // A whole number above 1 with no divisor but 1 and itself.
+        public static bool IsPrime(double x)
+        {
+            if (x < 2 || x % 1 != 0)
+                return false;
+            for (double divisor = 2; divisor * divisor <= x; divisor++)
+                if (x % divisor == 0)
+                    return false;
+            return true;
+        }
     }
 }

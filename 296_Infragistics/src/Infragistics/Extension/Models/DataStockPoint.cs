@@ -3,12 +3,11 @@ using System;
 namespace Infragistics.Extension.Models
 {
     /// <summary>
-    /// One trading period of a stock: its date, the four prices and the traded volume. Charts
+    /// One trading period of a stock: its date (from DataDatePoint), the four prices and the traded volume. Charts
     /// bind to these properties by name (Date, Open, High, Low, Close, Volume).
     /// </summary>
-    public class DataStockPoint
+    public class DataStockPoint : DataDatePoint
     {
-        public DateTime Date { get; set; }
         public double Open { get; set; }
         public double High { get; set; }
         public double Low { get; set; }

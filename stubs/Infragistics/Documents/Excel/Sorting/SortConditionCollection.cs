@@ -9,6 +9,15 @@ namespace Infragistics.Documents.Excel.Sorting
 	{
 		private readonly List<KeyValuePair<T, SortCondition>> conditions = new List<KeyValuePair<T, SortCondition>>();
 
+		/// <summary>Called after the conditions change (the worksheet's sort settings sort their region again).</summary>
+		internal Action Changed { get; set; }
+
+		private void OnChanged()
+		{
+			if (this.Changed != null)
+				this.Changed();
+		}
+
 		public int Count
 		{
 			get { return this.conditions.Count; }
@@ -25,6 +34,7 @@ namespace Infragistics.Documents.Excel.Sorting
 			if (this.conditions.Exists(c => Equals(c.Key, sortKey)))
 				throw new ArgumentException("The item is already sorted.", "sortKey");
 			this.conditions.Add(new KeyValuePair<T, SortCondition>(sortKey, sortCondition));
+			this.OnChanged();
 		}
 
 		// All or nothing: a key given twice (or already present) adds none of them.
@@ -35,11 +45,13 @@ namespace Infragistics.Documents.Excel.Sorting
 				if (this.conditions.Exists(c => Equals(c.Key, added[i].Key)) || added.FindIndex(c => Equals(c.Key, added[i].Key)) != i)
 					throw new ArgumentException("The item is already sorted.", "sortConditions");
 			this.conditions.AddRange(added);
+			this.OnChanged();
 		}
 
 		public void Clear()
 		{
 			this.conditions.Clear();
+			this.OnChanged();
 		}
 
 		public IEnumerator<KeyValuePair<T, SortCondition>> GetEnumerator()

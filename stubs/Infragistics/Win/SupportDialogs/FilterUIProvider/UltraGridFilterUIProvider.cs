@@ -6,6 +6,7 @@ namespace Infragistics.Win.SupportDialogs.FilterUIProvider
 {
 	public class UltraGridFilterUIProvider : Component, IFilterUIProvider
 	{
+		public OperandListFilterBehavior OperandListFilterBehavior { get; set; }
 		public event System.EventHandler<AfterMenuPopulateEventArgs> AfterMenuPopulate;
 		public event System.EventHandler<ButtonToolClickEventArgs> ButtonToolClick;
 

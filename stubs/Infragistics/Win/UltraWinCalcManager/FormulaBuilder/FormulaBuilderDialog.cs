@@ -39,10 +39,10 @@ namespace Infragistics.Win.UltraWinCalcManager.FormulaBuilder
 		}
 
 		/// <summary>Raised for each operand before it is listed; a cancel leaves it out.</summary>
-		public event EventHandler<OperandInitializingEventArgs> OperandInitializing;
+		public event OperandInitializingEventHandler OperandInitializing;
 
 		/// <summary>Raised for each function before it is listed; the stand-in has no function catalogue, so it lists none.</summary>
-		public event EventHandler<FunctionInitializingEventArgs> FunctionInitializing;
+		public event FunctionInitializingEventHandler FunctionInitializing;
 
 		/// <summary>The formula as edited in the dialog.</summary>
 		public string Formula

@@ -6,6 +6,8 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 {
 	public class UltraCalculatorDropDown : ComboBox, ISupportInitialize
 	{
+		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
+		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 
 		/// <summary>The calculator's buttons.</summary>

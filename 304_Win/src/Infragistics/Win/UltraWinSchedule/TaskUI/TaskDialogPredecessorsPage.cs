@@ -348,7 +348,7 @@ namespace Infragistics.Win.UltraWinSchedule.TaskUI
                         {                            
                             this.gridPredecessors.DisplayLayout.Override.AllowUpdate = DefaultableBoolean.False;
                             this.gridPredecessors.DisplayLayout.Override.AllowAddNew = AllowAddNew.No;
-                            this.gridPredecessors.DisplayLayout.Override.SelectTypeCell = SelectType.None;
+                            this.gridPredecessors.DisplayLayout.Override.SelectTypeCell = Infragistics.Win.UltraWinGrid.SelectType.None;
                         }
                         break;
                     case Activation.NoEdit:

@@ -1,0 +1,59 @@
+Option Strict On
+Option Explicit On
+
+Namespace My.Resources
+
+    '''<summary>
+    '''  A strongly-typed resource class, for looking up localized strings, etc.
+    '''</summary>
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Private resourceCulture As Global.System.Globalization.CultureInfo
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    resourceMan = New Global.System.Resources.ResourceManager("RTF_Editor.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set
+                resourceCulture = value
+            End Set
+        End Property
+
+        Friend ReadOnly Property Find() As String
+            Get
+                Return ResourceManager.GetString("Find", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property FindText() As String
+            Get
+                Return ResourceManager.GetString("FindText", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property LineThickness() As String
+            Get
+                Return ResourceManager.GetString("LineThickness", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property NoSuggestions() As String
+            Get
+                Return ResourceManager.GetString("NoSuggestions", resourceCulture)
+            End Get
+        End Property
+
+    End Module
+End Namespace

@@ -1,0 +1,80 @@
+namespace ActivityIndicatorDemo.Properties {
+    /// <summary>
+    ///   A strongly-typed resource class, for looking up localized strings, etc.
+    /// </summary>
+    internal class Resources {
+
+        private static global::System.Resources.ResourceManager resourceMan;
+
+        private static global::System.Globalization.CultureInfo resourceCulture;
+
+        internal Resources() {
+        }
+
+        internal static global::System.Resources.ResourceManager ResourceManager {
+            get {
+                if (object.ReferenceEquals(resourceMan, null)) {
+                    resourceMan = new global::System.Resources.ResourceManager("ActivityIndicatorDemo.Properties.Resources", typeof(Resources).Assembly);
+                }
+                return resourceMan;
+            }
+        }
+
+        internal static global::System.Globalization.CultureInfo Culture {
+            get {
+                return resourceCulture;
+            }
+            set {
+                resourceCulture = value;
+            }
+        }
+
+        internal static string SampleTitle {
+            get {
+                return ResourceManager.GetString("SampleTitle", resourceCulture);
+            }
+        }
+
+        internal static string CodeViewerTitle {
+            get {
+                return ResourceManager.GetString("CodeViewerTitle", resourceCulture);
+            }
+        }
+
+        internal static string CS_CodeViewerFilePath {
+            get {
+                return ResourceManager.GetString("CS_CodeViewerFilePath", resourceCulture);
+            }
+        }
+
+        internal static string VB_CodeViewerFilePath {
+            get {
+                return ResourceManager.GetString("VB_CodeViewerFilePath", resourceCulture);
+            }
+        }
+
+        internal static string Button_Stop {
+            get {
+                return ResourceManager.GetString("Button_Stop", resourceCulture);
+            }
+        }
+
+        internal static string Button_Start {
+            get {
+                return ResourceManager.GetString("Button_Start", resourceCulture);
+            }
+        }
+
+        internal static string Marquee_Marker_Width {
+            get {
+                return ResourceManager.GetString("Marquee_Marker_Width", resourceCulture);
+            }
+        }
+
+        internal static string Animation_Speed {
+            get {
+                return ResourceManager.GetString("Animation_Speed", resourceCulture);
+            }
+        }
+    }
+}

@@ -1,0 +1,71 @@
+Option Strict On
+Option Explicit On
+
+Namespace My.Resources
+
+    '''<summary>
+    '''  A strongly-typed resource class, for looking up localized strings, etc.
+    '''</summary>
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Private resourceCulture As Global.System.Globalization.CultureInfo
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    resourceMan = New Global.System.Resources.ResourceManager("Logical_Day_VB.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set
+                resourceCulture = value
+            End Set
+        End Property
+
+        Friend ReadOnly Property AppTitle() As String
+            Get
+                Return ResourceManager.GetString("AppTitle", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Current() As String
+            Get
+                Return ResourceManager.GetString("Current", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Following() As String
+            Get
+                Return ResourceManager.GetString("Following", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property LogicalDayMessage() As String
+            Get
+                Return ResourceManager.GetString("LogicalDayMessage", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Previous() As String
+            Get
+                Return ResourceManager.GetString("Previous", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property SaveChanges() As String
+            Get
+                Return ResourceManager.GetString("SaveChanges", resourceCulture)
+            End Get
+        End Property
+
+    End Module
+End Namespace

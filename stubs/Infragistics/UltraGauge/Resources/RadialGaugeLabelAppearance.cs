@@ -1,0 +1,17 @@
+// Stand-in for the vendor control library (not its code): how the labels of a radial scale look.
+using System.Drawing;
+
+namespace Infragistics.UltraGauge.Resources
+{
+	public class RadialGaugeLabelAppearance
+	{
+		public BrushElementCollection BrushElements { get; } = new BrushElementCollection();
+		public Font Font { get; set; }
+		public GaugeShadow Shadow { get; } = new GaugeShadow();
+		public double Extent { get; set; }
+		public double PreTerminal { get; set; }
+		public double PostInitial { get; set; }
+		public double SpanMaximum { get; set; }
+		public string FormatString { get; set; }
+	}
+}

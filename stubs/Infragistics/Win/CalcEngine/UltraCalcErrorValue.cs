@@ -1,0 +1,32 @@
+// Stand-in for the vendor control library (not its code): an error result of a formula.
+namespace Infragistics.Win.CalcEngine
+{
+	public class UltraCalcErrorValue
+	{
+		public UltraCalcErrorValue(UltraCalcErrorCode code)
+			: this(code, null, null)
+		{
+		}
+
+		public UltraCalcErrorValue(UltraCalcErrorCode code, string message)
+			: this(code, message, null)
+		{
+		}
+
+		public UltraCalcErrorValue(UltraCalcErrorCode code, string message, object errorValue)
+		{
+			Code = code;
+			Message = message;
+			ErrorValue = errorValue;
+		}
+
+		public UltraCalcErrorCode Code { get; private set; }
+		public string Message { get; private set; }
+		public object ErrorValue { get; private set; }
+
+		public override string ToString()
+		{
+			return "#" + Code.ToString().ToUpperInvariant() + "!";
+		}
+	}
+}

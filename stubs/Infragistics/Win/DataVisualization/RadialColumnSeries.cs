@@ -1,0 +1,12 @@
+// Stand-in for the vendor control library (not its code): a radial series drawn as columns along a category angle axis.
+namespace Infragistics.Win.DataVisualization
+{
+    public class RadialColumnSeries : Series
+    {
+        public CategoryAngleAxis AngleAxis { get; set; }
+        public NumericRadiusAxis ValueAxis { get; set; }
+        public string ValueMemberPath { get; set; }
+        public UltraLegend Legend { get; set; }
+        public MarkerType MarkerType { get; set; }
+    }
+}

@@ -1,0 +1,7 @@
+// Stand-in for the vendor control library (not its code): layers drawn as columns, stacked to 100%.
+namespace Infragistics.Win.DataVisualization
+{
+    public class Stacked100ColumnSeries : HorizontalStackedSeriesBase
+    {
+    }
+}

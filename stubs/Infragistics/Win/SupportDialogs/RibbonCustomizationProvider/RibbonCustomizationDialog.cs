@@ -1,0 +1,43 @@
+// Stand-in for the vendor control library (not its code): the ribbon customization dialog: a tab for the ribbon, one for the quick access toolbar, and OK/Cancel (the pages list the manager's tools only).
+using System.Drawing;
+using System.Windows.Forms;
+using Infragistics.Win.UltraWinTabControl;
+using Infragistics.Win.UltraWinToolbars;
+
+namespace Infragistics.Win.SupportDialogs.RibbonCustomizationProvider
+{
+	public class RibbonCustomizationDialog : Form
+	{
+		public RibbonCustomizationDialog(UltraToolbarsManager manager, RibbonCustomizationType customizationType)
+		{
+			this.Text = "Customize";
+			this.ClientSize = new Size(640, 440);
+			this.StartPosition = FormStartPosition.CenterParent;
+			this.TabControl = new UltraTabControl { Dock = DockStyle.Fill };
+			UltraTab ribbonTab = this.TabControl.Tabs.Add("customizeRibbon", "Customize Ribbon");
+			UltraTab qatTab = this.TabControl.Tabs.Add("quickAccessToolbar", "Quick Access Toolbar");
+			foreach (UltraTab tab in new[] { ribbonTab, qatTab })
+			{
+				ListBox tools = new ListBox { Dock = DockStyle.Fill };
+				if (manager != null)
+					foreach (ToolBase tool in manager.Tools)
+						tools.Items.Add(tool.SharedProps.Caption ?? tool.Key);
+				tab.TabPage.Controls.Add(tools);
+			}
+			this.TabControl.SelectedTab = customizationType == RibbonCustomizationType.QuickAccessToolbar ? qatTab : ribbonTab;
+
+			FlowLayoutPanel buttons = new FlowLayoutPanel { Dock = DockStyle.Bottom, FlowDirection = FlowDirection.RightToLeft, Height = 36 };
+			Button cancel = new Button { Text = "Cancel", DialogResult = DialogResult.Cancel };
+			Button ok = new Button { Text = "OK", DialogResult = DialogResult.OK };
+			buttons.Controls.Add(cancel);
+			buttons.Controls.Add(ok);
+			this.AcceptButton = ok;
+			this.CancelButton = cancel;
+			this.Controls.Add(this.TabControl);
+			this.Controls.Add(buttons);
+		}
+
+		/// <summary>The dialog's tabs (the ribbon's and the quick access toolbar's).</summary>
+		public UltraTabControl TabControl { get; private set; }
+	}
+}

@@ -1,0 +1,50 @@
+// Stand-in for the vendor control library (not its code): the column filters of a band, one for each of its columns (made on first use).
+using System.Collections.Generic;
+
+namespace Infragistics.Win.UltraWinGrid
+{
+	public class ColumnFiltersCollection
+	{
+		private readonly UltraGridBand band;
+		private readonly Dictionary<UltraGridColumn, ColumnFilter> filters = new Dictionary<UltraGridColumn, ColumnFilter>();
+
+		internal ColumnFiltersCollection(UltraGridBand band)
+		{
+			this.band = band;
+		}
+
+		public ColumnFilter this[UltraGridColumn column]
+		{
+			get
+			{
+				ColumnFilter filter;
+				if (!this.filters.TryGetValue(column, out filter))
+					this.filters.Add(column, filter = new ColumnFilter(column, FilterLogicalOperator.And));
+				return filter;
+			}
+		}
+
+		/// <summary>The filter of the band's column at the index.</summary>
+		/// <summary>The filter of each column of the band.</summary>
+		public object[] All
+		{
+			get
+			{
+				var all = new List<object>();
+				foreach (UltraGridColumn column in this.band.Columns)
+					all.Add(this[column]);
+				return all.ToArray();
+			}
+		}
+
+		public ColumnFilter this[int index]
+		{
+			get { return this[this.band.Columns[index]]; }
+		}
+
+		public ColumnFilter this[string key]
+		{
+			get { return this[this.band.Columns[key]]; }
+		}
+	}
+}

@@ -1,0 +1,10 @@
+// Stand-in for the vendor control library (not its code): which days a month of a calendar shows.
+namespace Infragistics.Win.UltraWinSchedule
+{
+	public enum DayDisplayStyle
+	{
+		Default = 0,
+		AllDays = 1,
+		WorkDaysOnly = 2
+	}
+}

@@ -1,0 +1,32 @@
+// Stand-in for the vendor control library (not its code): the days of the week of a calendar.
+using System.Collections.Generic;
+
+namespace Infragistics.Win.UltraWinSchedule
+{
+	public class DaysOfWeekCollection
+	{
+		private readonly Dictionary<System.DayOfWeek, DayOfWeek> items = new Dictionary<System.DayOfWeek, DayOfWeek>();
+
+		/// <summary>The day of the week (made on first use).</summary>
+		public DayOfWeek this[System.DayOfWeek dayOfWeek]
+		{
+			get
+			{
+				DayOfWeek item;
+				if (!this.items.TryGetValue(dayOfWeek, out item))
+					this.items[dayOfWeek] = item = new DayOfWeek(dayOfWeek);
+				return item;
+			}
+		}
+
+		/// <summary>Every day of the week enabled and shown again.</summary>
+		public void Reset()
+		{
+			foreach (DayOfWeek day in this.items.Values)
+			{
+				day.Enabled = true;
+				day.Visible = true;
+			}
+		}
+	}
+}

@@ -1,0 +1,14 @@
+// Stand-in for the vendor control library (not its code): the states of the month view, as bit flags.
+using System;
+
+namespace Infragistics.Win.UltraWinSchedule.MonthViewSingle
+{
+	[Flags]
+	public enum UltraMonthViewSingleState
+	{
+		/// <summary>The calendar has an active day.</summary>
+		ActiveDay = 1,
+		/// <summary>The active day is today.</summary>
+		ActiveDayIsToday = 2,
+	}
+}

@@ -1,0 +1,28 @@
+// Stand-in for the vendor control library (not its code): the months of every year of a calendar.
+using System.Collections.Generic;
+
+namespace Infragistics.Win.UltraWinSchedule
+{
+	public class MonthsOfYearCollection
+	{
+		private readonly Dictionary<int, MonthOfYear> items = new Dictionary<int, MonthOfYear>();
+
+		/// <summary>The item (made on first use).</summary>
+		public MonthOfYear this[int monthNumber]
+		{
+			get
+			{
+				MonthOfYear item;
+				if (!this.items.TryGetValue(monthNumber, out item))
+					this.items[monthNumber] = item = new MonthOfYear(monthNumber);
+				return item;
+			}
+		}
+
+		/// <summary>Drops every item, so all take their defaults again.</summary>
+		public void Reset()
+		{
+			this.items.Clear();
+		}
+	}
+}

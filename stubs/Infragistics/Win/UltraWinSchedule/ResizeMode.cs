@@ -1,0 +1,10 @@
+// Stand-in for the vendor control library (not its code): how a multi-month calendar answers a change of its size.
+namespace Infragistics.Win.UltraWinSchedule
+{
+	public enum ResizeMode
+	{
+		Default = 0,
+		ChangeMonthDimensions = 1,
+		ChangeDaySize = 2
+	}
+}

@@ -1,0 +1,13 @@
+// Stand-in for the vendor control library (not its code): how many days or activities a calendar lets the user select.
+namespace Infragistics.Win.UltraWinSchedule
+{
+	public enum SelectType
+	{
+		Default = 0,
+		None = 1,
+		Single = 2,
+		Extended = 3,
+		SingleAutoDrag = 4,
+		ExtendedAutoDrag = 5
+	}
+}

@@ -1,0 +1,10 @@
+// Stand-in for the vendor control library (not its code): a group of tabs of a tabbed MDI manager, with its own settings.
+namespace Infragistics.Win.UltraWinTabbedMdi
+{
+	public class MdiTabGroup
+	{
+		public int Index { get; internal set; }
+		public MdiTabSettings TabSettings { get; } = new MdiTabSettings();
+		public MdiTabGroupSettings Settings { get; } = new MdiTabGroupSettings();
+	}
+}

@@ -1,0 +1,12 @@
+// Stand-in for the vendor control library (not its code): the tab groups of a tabbed MDI manager.
+using System.Collections.ObjectModel;
+
+namespace Infragistics.Win.UltraWinTabbedMdi
+{
+	public class MdiTabGroupsCollection : ReadOnlyCollection<MdiTabGroup>
+	{
+		public MdiTabGroupsCollection() : base(new System.Collections.Generic.List<MdiTabGroup>())
+		{
+		}
+	}
+}

@@ -1,0 +1,17 @@
+// Stand-in for the vendor control library (not its code): a toolbar that shows one of its task pane tools at a time (kept as set; the stand-in's dock areas list its tools like a toolbar's).
+namespace Infragistics.Win.UltraWinToolbars
+{
+	public class UltraTaskPaneToolbar : UltraToolbar
+	{
+		public UltraTaskPaneToolbar(string key) : base(key)
+		{
+		}
+
+		public DefaultableBoolean AllowNavigationViaMenu { get; set; }
+		public int DockedContentExtent { get; set; }
+		public string HomeTaskPaneToolKey { get; set; }
+		public string SelectedTaskPaneToolKey { get; set; }
+		public NavigationButtonStyle NavigationButtonStyle { get; set; }
+		public DefaultableBoolean ShowHomeButton { get; set; }
+	}
+}

@@ -1,0 +1,155 @@
+Imports System.Reflection
+Imports GridUsingUltraEditors
+Imports Infragistics.Win
+Imports Infragistics.Win.UltraWinEditors
+Imports Infragistics.Win.UltraWinEditors.UltraWinCalc
+Imports Infragistics.Win.UltraWinGrid
+Imports Xunit
+
+Public Class Form1Tests
+
+    Private Shared Function Find(Of T As Control)(form As Form, name As String) As T
+        Return DirectCast(form.Controls.Find(name, True)(0), T)
+    End Function
+
+    ' The grid raises CellChange while the user edits a cell; the stand-in grid has no cell editing.
+    Private Shared Sub RaiseCellChange(grid As UltraGrid, cell As UltraGridCell)
+        Dim handler = DirectCast(GetType(UltraGrid).GetField("CellChange", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(grid), [Delegate])
+        handler.DynamicInvoke(grid, New CellEventArgs(cell))
+    End Sub
+
+    <Fact>
+    Public Sub Load_FillsAutoOrderedAmounts_AndTheBudgetsLeft()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
+            Assert.Equal(22, grid.Rows.Count)
+            ' Buffalo Wings: par 5, count 3, auto order: 2 ordered. Stuffed Chicken isn't auto ordered.
+            Assert.Equal(2D, CDec(grid.Rows(0).Cells(6).Value))
+            Assert.Equal(0D, CDec(grid.Rows(1).Cells(6).Value))
+            ' Meat: 200 - (4*2 + 18*4 + 12*6) = 48.
+            Assert.Equal(48D, CDec(Find(Of UltraCurrencyEditor)(form, "meatAvailableBudget").Value))
+            Assert.Equal(Color.Black, Find(Of UltraCurrencyEditor)(form, "meatAvailableBudget").Appearance.ForeColor)
+            ' Dairy: 60 - (4*5 + 3*15 + 2*2 + 6*1) = -15, shown red.
+            Assert.Equal(-15D, CDec(Find(Of UltraCurrencyEditor)(form, "dairyAvailableBudget").Value))
+            Assert.Equal(Color.Red, Find(Of UltraCurrencyEditor)(form, "dairyAvailableBudget").Appearance.ForeColor)
+            Assert.Equal("Meat", grid.Rows(0).Cells(2).Text)
+            Assert.Equal("Price", grid.DisplayLayout.Bands(0).Columns(1).Header.Caption)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CheckingAutoOrder_OrdersUpToPar()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
+            Dim chicken = grid.Rows(1)
+            chicken.Cells(5).Column.Editor.Value = True
+            RaiseCellChange(grid, chicken.Cells(5))
+            Assert.Equal(6D, CDec(chicken.Cells(6).Value))
+            ' Committing the row updates the budgets: meat 48 - 12*6 = -24.
+            chicken.Update()
+            Assert.Equal(-24D, CDec(Find(Of UltraCurrencyEditor)(form, "meatAvailableBudget").Value))
+            Assert.Equal(Color.Red, Find(Of UltraCurrencyEditor)(form, "meatAvailableBudget").Appearance.ForeColor)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UncheckingAutoOrder_KeepsTheOrderedAmount()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
+            Dim wings = grid.Rows(0)
+            wings.Cells(5).Column.Editor.Value = False
+            RaiseCellChange(grid, wings.Cells(5))
+            Assert.Equal(2D, CDec(wings.Cells(6).Value))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ChangingTheCategory_MovesTheOrderToTheOtherBudget()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
+            Dim steaks = grid.Rows(2)
+            ' Steaks (18 x 4 = 72) from Meat to Misc food.
+            steaks.Cells(2).Column.Editor.Value = 3
+            RaiseCellChange(grid, steaks.Cells(2))
+            Assert.Equal(3, CInt(steaks.Cells(2).Value))
+            Assert.Equal("Misc Food", steaks.Cells(2).Text)
+            Assert.Equal(120D, CDec(Find(Of UltraCurrencyEditor)(form, "meatAvailableBudget").Value))
+            Assert.Equal(-112D, CDec(Find(Of UltraCurrencyEditor)(form, "miscFoodAvailableBudget").Value))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ACategoryCodeOutsideTheList_IsLeftOutOfEveryBudget()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
+            Dim napkins = grid.Rows(21)
+            ' Napkins: 0.1 x 388 = 38.80 of the non food budget.
+            napkins.Cells(2).Column.Editor.Value = 9
+            RaiseCellChange(grid, napkins.Cells(2))
+            Assert.Equal(30.5D, CDec(Find(Of UltraCurrencyEditor)(form, "nonFoodAvailableBudget").Value))
+            Assert.Equal(48D, CDec(Find(Of UltraCurrencyEditor)(form, "meatAvailableBudget").Value))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DisplayStyleCombo_SetsTheStyleOfTheEditorsOnTheFormAndInTheGroup()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim combo = Find(Of ComboBox)(form, "cboDisplayStyle")
+            Assert.Equal(CType(3, EmbeddableElementDisplayStyle), Find(Of UltraCalculatorDropDown)(form, "ultraCalculatorDropDown1").DisplayStyle)
+            combo.SelectedIndex = 3
+            Dim style = CType(5, EmbeddableElementDisplayStyle)
+            Assert.Equal(style, Find(Of UltraCalculatorDropDown)(form, "ultraCalculatorDropDown1").DisplayStyle)
+            Assert.Equal(style, Find(Of UltraCurrencyEditor)(form, "meatTotalBudget").DisplayStyle)
+            Assert.Equal(style, Find(Of UltraCurrencyEditor)(form, "nonFoodAvailableBudget").DisplayStyle)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SupportThemes_TurnsOsThemesOnAndOffForTheTopLevelControls()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim check = Find(Of CheckBox)(form, "chkSupportThemes")
+            Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
+            Assert.Equal(DefaultableBoolean.False, grid.UseOsThemes)
+            check.Checked = True
+            Assert.Equal(DefaultableBoolean.True, grid.UseOsThemes)
+            check.Checked = False
+            Assert.Equal(DefaultableBoolean.False, grid.UseOsThemes)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+End Class

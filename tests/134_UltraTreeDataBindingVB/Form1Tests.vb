@@ -1,0 +1,114 @@
+Imports System.Reflection
+Imports Infragistics.Win.UltraWinTree
+Imports UltraTree_DataBinding_VB
+Imports Xunit
+
+' The form's Load reads UltraGrid.mdb through OleDb, which Mono does not implement (an OleDb
+' connection made there also fails when it is finalized). These tests put tables of the same
+' shape into the form's data set and run the rest of Load: InitializeUI and the tree's binding.
+Public Class Form1Tests
+
+    Private Shared Function LoadedForm() As Form1
+        Dim form As New Form1()
+        Dim data = DirectCast(GetType(Form1).GetField("mvarDataSet", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form), DataSet)
+        Dim customers = data.Tables.Add("Customers")
+        customers.Columns.Add("CustomerID", GetType(Integer))
+        customers.Columns.Add("FirstName", GetType(String))
+        customers.Columns.Add("LastName", GetType(String))
+        customers.Rows.Add(1, "Ann", "Lee")
+        customers.Rows.Add(2, "Bob", "Ray")
+        Dim invoices = data.Tables.Add("Invoices")
+        invoices.Columns.Add("InvoiceID", GetType(Integer))
+        invoices.Columns.Add("CustomerID", GetType(Integer))
+        invoices.Columns.Add("InvoiceDate", GetType(DateTime))
+        invoices.Columns.Add("Total", GetType(Decimal))
+        invoices.Rows.Add(10, 1, New DateTime(2020, 1, 2), 100D)
+        invoices.Rows.Add(11, 1, New DateTime(2020, 1, 3), 99.99D)
+        invoices.Rows.Add(12, 2, New DateTime(2020, 1, 4), DBNull.Value)
+        Dim details = data.Tables.Add("InvoiceDetails")
+        details.Columns.Add("DetailID", GetType(Integer))
+        details.Columns.Add("InvoiceID", GetType(Integer))
+        details.Columns.Add("ProductID", GetType(Integer))
+        details.Columns.Add("Total", GetType(Decimal))
+        details.Rows.Add(100, 10, 7, 100D)
+        Dim products = data.Tables.Add("Products")
+        products.Columns.Add("ProductID", GetType(Integer))
+        products.Columns.Add("Name", GetType(String))
+        products.Columns.Add("UnitCost", GetType(Decimal))
+        products.Rows.Add(7, "Widget", 50D)
+        data.Relations.Add("Invoices", customers.Columns("CustomerID"), invoices.Columns("CustomerID"), False)
+        data.Relations.Add("Invoice Details", invoices.Columns("InvoiceID"), details.Columns("InvoiceID"), False)
+        GetType(Form1).GetMethod("InitializeUI", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, Nothing)
+        form.ultraTree1.SetDataBinding(data, Nothing)
+        Return form
+    End Function
+
+    <Fact>
+    Public Sub BindingTheDataSet_ShowsCustomersWithTheirInvoicesAndDetails()
+        Using form = LoadedForm()
+            Dim customers = form.ultraTree1.Nodes
+            Assert.Equal(2, customers.Count)
+            Assert.False(customers.ColumnSetResolved.Columns("CustomerID").Visible)
+            Assert.Equal(Color.Cyan, customers.ColumnSetResolved.Columns("FirstName").CellAppearance.BackColor)
+            Dim invoices = customers(0).Nodes
+            Assert.Equal(2, invoices.Count)
+            Assert.Equal("Invoices", invoices(0).BandName)
+            Assert.Equal("c", invoices.ColumnSetResolved.Columns("Total").Format)
+            Dim details = invoices(0).Nodes
+            Assert.Equal("Invoice Details", details.ColumnSetResolved.Key)
+            Assert.Same(form.uddProducts, details.ColumnSetResolved.Columns("ProductID").ValueList)
+            Assert.Equal("Product", details.ColumnSetResolved.Columns("ProductID").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceTotalsOfAHundredOrMore_AreHighlighted()
+        Using form = LoadedForm()
+            Dim invoices = form.ultraTree1.Nodes(0).Nodes
+            Assert.Equal(Color.Green, invoices(0).Cells("Total").Appearance.BackColor)
+            Assert.NotEqual(Color.Green, invoices(1).Cells("Total").Appearance.BackColor)
+            ' A missing total is left alone.
+            Assert.NotEqual(Color.Green, form.ultraTree1.Nodes(1).Nodes(0).Cells("Total").Appearance.BackColor)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BindToOptions_BindTheTreeToOneTable()
+        Using form = LoadedForm()
+            form.optBindTo.CheckedIndex = 2
+            Assert.Equal(3, form.ultraTree1.Nodes.Count)
+            Assert.Equal("Invoices", form.ultraTree1.Nodes.ColumnSetResolved.Key)
+            form.optBindTo.CheckedIndex = 4
+            Assert.Equal("Widget", form.ultraTree1.Nodes(0).Cells("Name").Value)
+            Assert.False(form.ultraTree1.Nodes.ColumnSetResolved.Columns("ProductID").Visible)
+            form.optBindTo.CheckedIndex = 0
+            Assert.Equal(2, form.ultraTree1.Nodes.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ViewStyleOptions_AndBandNodesCheckBox_SetTheTree()
+        Using form = LoadedForm()
+            form.optViewStyle.Value = ViewStyle.Standard
+            Assert.Equal(ViewStyle.Standard, form.ultraTree1.ViewStyle)
+            form.chkAlwaysShowBandNodes.Checked = True
+            Assert.Equal(ShowBandNodes.Always, form.ultraTree1.ColumnSettings.ShowBandNodes)
+            form.chkAlwaysShowBandNodes.Checked = False
+            Assert.Equal(ShowBandNodes.Default, form.ultraTree1.ColumnSettings.ShowBandNodes)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AutoFitColumns_InOutlookExpressView_FitsTheColumnsWithoutAsking()
+        Using form = LoadedForm()
+            ' Bound to one table, the OutlookExpress view asks nothing.
+            form.optBindTo.CheckedIndex = 1
+            form.optViewStyle.Value = ViewStyle.OutlookExpress
+            form.chkAutoFitColumns.Checked = True
+            Assert.Equal(AutoFitColumns.ResizeAllColumns, form.ultraTree1.ColumnSettings.AutoFitColumns)
+            form.chkAutoFitColumns.Checked = False
+            Assert.Equal(AutoFitColumns.Default, form.ultraTree1.ColumnSettings.AutoFitColumns)
+        End Using
+    End Sub
+
+End Class

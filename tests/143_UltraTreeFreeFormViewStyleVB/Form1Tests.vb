@@ -1,0 +1,86 @@
+Imports System.Reflection
+Imports Infragistics.Win.UltraWinTree
+Imports UltraTree_FreeForm_ViewStyle_VB
+Imports Xunit
+
+' The form's Load reads UltraGrid.mdb through OleDb, which Mono does not implement (an OleDb
+' connection made there also fails when it is finalized), so these tests run Load's other steps
+' on a form that is not shown; the patient tests give the form tables of the database's shape.
+Public Class Form1Tests
+
+    Private Shared Sub Run(form As Form1, method As String)
+        GetType(Form1).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, Nothing)
+    End Sub
+
+    Private Shared Function PatientData() As DataSet
+        Dim data As New DataSet()
+        Dim patients = data.Tables.Add("Patients")
+        For Each name In {"PatientID", "FirstName", "MiddleName", "LastName", "Address1", "Address2", "City", "State", "ZipCode", "Phone", "Email", "Height", "Weight", "BloodType", "PhysicianID", "HospitalID", "HealthCareID"}
+            patients.Columns.Add(name, GetType(String))
+        Next
+        patients.Columns.Add("DateOfBirth", GetType(DateTime))
+        patients.Columns.Add("DateOfLastPhysical", GetType(DateTime))
+        Dim row = patients.Rows.Add("7", "Ann", "B", "Lee", "1 Main St", "", "Springfield", "IL", "62701", "555-0100", "ann@example.com", "170", "60", "A+", "3", "4", "5")
+        row("DateOfBirth") = New DateTime(1980, 2, 3)
+        row("DateOfLastPhysical") = New DateTime(2020, 6, 7)
+        Dim physicians = data.Tables.Add("Physicians")
+        physicians.Columns.Add("PhysicianID", GetType(String))
+        physicians.Columns.Add("FirstName", GetType(String))
+        physicians.Columns.Add("MiddleName", GetType(String))
+        physicians.Columns.Add("LastName", GetType(String))
+        physicians.Rows.Add("3", "Ian", "J", "Cole")
+        Dim hospitals = data.Tables.Add("Hospitals")
+        hospitals.Columns.Add("HospitalID", GetType(String))
+        hospitals.Columns.Add("Name", GetType(String))
+        hospitals.Rows.Add("4", "General")
+        Dim plans = data.Tables.Add("HealthPlans")
+        plans.Columns.Add("HeathPlanID", GetType(String))
+        plans.Columns.Add("Name", GetType(String))
+        plans.Rows.Add("5", "Basic")
+        Return data
+    End Function
+
+    <Fact>
+    Public Sub AnimalTree_GivesEachAnimalAColumnSetOfItsAttributes()
+        Using form As New Form1()
+            Run(form, "PopulateTreeWithAnimalData")
+            Dim tree = form.treeAnimals
+            Assert.Equal(ViewStyle.FreeForm, tree.ViewStyle)
+            Assert.Equal("Animals", tree.Nodes(0).Text)
+            Dim categories = tree.Nodes(0).Nodes
+            Assert.Equal(3, categories.Count)
+            Assert.Equal("Mammals", categories(0).Text)
+            Dim dog = categories(0).Nodes(0)
+            Assert.Equal("Dog", dog.Override.ColumnSet.Key)
+            Assert.Equal(4, dog.Override.ColumnSet.Columns.Count)
+            Assert.Equal("Collie", dog.Cells("breed").Value)
+            Assert.Same(tree.ColumnSettings.ColumnSets("Penguin"), categories(1).Nodes(1).Override.ColumnSet)
+            Assert.True(categories(2).Expanded)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PatientTree_ShowsEachPatientWithAddressAndStatsNodes()
+        Using form As New Form1()
+            GetType(Form1).GetField("mvarDataSet", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(form, PatientData())
+            Run(form, "InitializeColumnSets")
+            Run(form, "PopulateTreeWithPatientData")
+            Dim tree = form.treePatients
+            Assert.Equal(1, tree.Nodes.Count)
+            Dim patient = tree.Nodes(0)
+            Assert.Equal("Lee", patient.Cells("Last Name").Value)
+            Dim address = patient.Nodes(0)
+            Assert.Equal("Springfield", address.Cells("City").Value)
+            Dim stats = patient.Nodes(1)
+            Assert.Equal("A+", stats.Cells("Blood Type").Value)
+            Assert.Equal("3", stats.Cells("Physician").Value)
+            Dim statsSet = tree.ColumnSettings.ColumnSets("Stats")
+            Assert.Same(form.uddPhysicians, statsSet.Columns("Physician").ValueList)
+            Assert.Equal(Color.Chartreuse, statsSet.CellAppearance.BackColor)
+            Assert.Equal(Color.Pink, tree.ColumnSettings.ColumnSets("Patients").CellAppearance.BackColor)
+            Assert.Equal("General", form.uddHospitals.GetText(CObj("4"), -1))
+            Assert.True(patient.Expanded)
+        End Using
+    End Sub
+
+End Class

@@ -1,0 +1,148 @@
+Imports Infragistics.Win
+Imports Infragistics.Win.UltraWinToolbars
+Imports Office2010_Style_RibbonVB
+Imports Xunit
+
+Public Class Form1Tests
+
+    Private Shared Function Shown() As Form1
+        Dim form As New Form1()
+        form.Show()
+        Application.DoEvents()
+        Return form
+    End Function
+
+    <Fact>
+    Public Sub Load_BuildsTheRibbonMenusAndQuickAccessToolbar()
+        Dim form = Shown()
+        Try
+            Dim ribbon = form.UltraToolbarsManager1.Ribbon
+            Assert.Equal({"Home", "ResizingDemo", "ContextualTab"}, ribbon.Tabs.Select(Function(t) t.Key).ToArray())
+            Assert.Same(ribbon.ContextualTabGroups(0), ribbon.Tabs("ContextualTab").ContextualTabGroup)
+            Assert.Equal("ClipboardDialogLauncher", ribbon.Tabs("Home").Groups(0).DialogBoxLauncherKey)
+            ' "save" and "listViewTool" name the tools Save and ListViewTool.
+            Assert.Equal("Save", ribbon.Tabs("ResizingDemo").Groups(0).Tools(2).Key)
+            Assert.Equal(7, ribbon.ApplicationMenu2010.NavigationMenu.Tools.Count)
+            Assert.Equal("Exit", ribbon.ApplicationMenu.FooterToolbar.Tools(0).Key)
+            Assert.Equal(QuickAccessToolbarLocation.AboveRibbon, ribbon.QuickAccessToolbar.Location)
+            Assert.Equal(4, ribbon.QuickAccessToolbar.Tools.Count)
+            Assert.Equal(16, DirectCast(form.UltraToolbarsManager1.Tools("FontSize"), ComboBoxTool).ValueList.ValueListItems.Count)
+            Assert.Equal(ToolbarStyle.Office2010, form.cmbStyle.Value)
+            Assert.Equal(FileMenuStyle.ApplicationMenu2010, ribbon.FileMenuStyle)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub StyleCombo_SetsTheStyle_AndAnOlderStyleGetsTheApplicationButtonImage()
+        Dim form = Shown()
+        Try
+            Dim manager = form.UltraToolbarsManager1
+            form.cmbStyle.Value = ToolbarStyle.Office2003
+            Assert.Equal(ToolbarStyle.Office2003, manager.Style)
+            Assert.False(manager.Office2007UICompatibility)
+            Assert.NotNull(manager.Ribbon.ApplicationMenuButtonImage)
+            Assert.Null(manager.Ribbon.FileMenuButtonCaption)
+
+            form.cmbStyle.Value = ToolbarStyle.Office2007
+            Assert.Equal(ToolbarStyle.Office2007, manager.Style)
+            Assert.Null(manager.Ribbon.ApplicationMenuButtonImage)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FileMenuCombo_SetsTheRibbonsFileMenuStyle()
+        Dim form = Shown()
+        Try
+            form.cmbFileMenu.Value = FileMenuStyle.ApplicationMenu
+            Assert.Equal(FileMenuStyle.ApplicationMenu, form.UltraToolbarsManager1.Ribbon.FileMenuStyle)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ColorSchemeCombo_SetsTheSharedColorScheme()
+        Dim form = Shown()
+        Dim before = Office2010ColorTable.ColorScheme
+        Try
+            form.cboColorScheme.Value = Office2010ColorScheme.Black
+            Assert.Equal(Office2010ColorScheme.Black, Office2010ColorTable.ColorScheme)
+        Finally
+            form.Close()
+            Office2010ColorTable.ColorScheme = before
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub QatPositionCombo_MovesTheQuickAccessToolbar()
+        Dim form = Shown()
+        Try
+            form.cboQatPosition.Value = QuickAccessToolbarLocation.BelowRibbon
+            Assert.Equal(QuickAccessToolbarLocation.BelowRibbon, form.UltraToolbarsManager1.Ribbon.QuickAccessToolbar.Location)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MinimizeCheckBox_MinimizesAndRestoresTheRibbon()
+        Dim form = Shown()
+        Try
+            form.chkMinimizeRibbon.Checked = True
+            Assert.True(form.UltraToolbarsManager1.Ribbon.IsMinimized)
+            form.chkMinimizeRibbon.Checked = False
+            Assert.False(form.UltraToolbarsManager1.Ribbon.IsMinimized)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FileButtonAppearanceCombo_PutsThePickedAppearanceInTheGrid()
+        Dim form = Shown()
+        Try
+            Dim ribbon = form.UltraToolbarsManager1.Ribbon
+            Assert.Same(ribbon.FileMenuButtonAppearance, form.pgFileMenuBtnApp.SelectedObject)
+            form.cmbFileBtnApp.SelectedIndex = 2
+            Assert.Same(ribbon.FileMenuButtonHotTrackAppearance, form.pgFileMenuBtnApp.SelectedObject)
+            Assert.Equal("The appearance of the file menu button under the mouse.", form.lblFileBtnAppDesc.Text)
+            form.cmbFileBtnApp.SelectedIndex = -1
+            Assert.Null(form.pgFileMenuBtnApp.SelectedObject)
+            Assert.Equal("Pick an appearance to edit it.", form.lblFileBtnAppDesc.Text)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AppMenu2010AppearanceCombo_PutsThePickedAppearanceInTheGrid()
+        Dim form = Shown()
+        Try
+            Dim menu = form.UltraToolbarsManager1.Ribbon.ApplicationMenu2010
+            Assert.Same(menu.HeaderAppearance, form.pgAppMenu2010App.SelectedObject)
+            form.cmbAppMenu2010App.SelectedIndex = 1
+            Assert.Same(menu.NavigationMenu.Settings.Appearance, form.pgAppMenu2010App.SelectedObject)
+            form.cmbAppMenu2010App.SelectedIndex = 2
+            Assert.Same(menu.ContentArea.Settings.Appearance, form.pgAppMenu2010App.SelectedObject)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DisplayButton_DropsTheMenuDownOnTheCalendarContent()
+        Dim form = Shown()
+        Try
+            form.btnDisplayAppMenu2010.PerformClick()
+            Dim menu = form.UltraToolbarsManager1.Ribbon.ApplicationMenu2010
+            Assert.Same(form.UltraToolbarsManager1.Tools("PopupContainerControlTool"), menu.ActiveContentTool)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+End Class

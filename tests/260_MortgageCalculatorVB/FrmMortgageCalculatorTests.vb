@@ -1,0 +1,110 @@
+Imports Infragistics.Win.UltraWinGrid
+Imports MortgageCalculator_VB
+Imports Xunit
+
+Public Class FrmMortgageCalculatorTests
+
+    ' The payment of a loan: principal * r / (1 - (1 + r)^-n), rounded to cents.
+    Private Shared Function Expected(principal As Double, rate As Double, years As Integer, perYear As Integer) As Decimal
+        Dim r = rate / (perYear * 100)
+        Return CDec(Math.Round(principal * r / (1 - Math.Pow(1 + r, -(years * perYear))), 2))
+    End Function
+
+    <Fact>
+    Public Sub Load_ShowsTheLoanAsACard_WithCaptionsFromTheStrings()
+        Dim form As New frmMortgageCalculator()
+        Try
+            form.Show()
+            Dim band = form.grdCalcPayment.DisplayLayout.Bands(0)
+            Assert.True(band.CardView)
+            Assert.True(band.Columns("MonthlyInterest").Hidden)
+            Assert.Equal("Term (years):", band.Columns("Term").Header.Caption)
+            Assert.Equal("c", band.Columns("Payment").Format)
+            Assert.False(form.cmdCalcPaymentSchedule.Enabled)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CalculatePayment_ComputesTheFormulaPayment_AndAllowsTheSchedule()
+        Dim form As New frmMortgageCalculator()
+        Try
+            form.Show()
+            form.cmdCalculatePayment.PerformClick()
+            Dim row = form.grdCalcPayment.Rows(0)
+            Assert.Equal(Expected(100000, 6.5, 15, 12), CDec(row.Cells("Payment").Value))
+            Assert.Equal(-180.0, CDbl(row.Cells("Exponent").Value))
+            Assert.True(form.cmdCalcPaymentSchedule.Enabled)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CalculatePayment_FollowsTheEnteredLoan()
+        Dim form As New frmMortgageCalculator()
+        Try
+            form.Show()
+            Dim row = form.grdCalcPayment.Rows(0)
+            row.Cells("Principal").Value = 250000D
+            row.Cells("Rate").Value = 4D
+            row.Cells("Term").Value = 30
+            form.cmdCalculatePayment.PerformClick()
+            Assert.Equal(Expected(250000, 4, 30, 12), CDec(row.Cells("Payment").Value))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CalculateSchedule_ListsEveryPaymentUntilThePrincipalIsPaid()
+        Dim form As New frmMortgageCalculator()
+        Try
+            form.Show()
+            Dim row = form.grdCalcPayment.Rows(0)
+            row.Cells("Term").Value = 1
+            form.cmdCalculatePayment.PerformClick()
+            form.cmdCalcPaymentSchedule.PerformClick()
+            Dim schedule = DirectCast(form.grdPaymentSchedule.DataSource, DataTable)
+            Assert.Equal(12, schedule.Rows.Count)
+            Assert.Equal(0D, Math.Round(CDec(schedule.Rows(11)("PrincipalRemaining")), 2))
+            Assert.Equal(15, CDate(schedule.Rows(0)("PaymentDate")).Day)
+            ' The share of principal in each payment is a column formula of the schedule grid.
+            Dim first = schedule.Rows(0)
+            Dim share = CDbl(first("PrincipalPayment")) / (CDbl(first("Interest")) + CDbl(first("PrincipalPayment")))
+            Assert.Equal(share, CDbl(first("PrincipalPercentage")), 5)
+            Assert.Equal("p", form.grdPaymentSchedule.DisplayLayout.Bands(0).Columns("PrincipalPercentage").Format)
+            Assert.False(form.cmdCalcPaymentSchedule.Enabled)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CalculatePayment_WithNoPrincipal_SaysThePaymentCannotBeCalculated()
+        Dim form As New frmMortgageCalculator()
+        Dim message As String = Nothing
+        Dim timer As New Timer() With {.Interval = 200}
+        Try
+            form.Show()
+            form.grdCalcPayment.Rows(0).Cells("Principal").Value = 0D
+            AddHandler timer.Tick, Sub()
+                                       Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f IsNot form)
+                                       If box IsNot Nothing Then
+                                           timer.Stop()
+                                           message = String.Join(" ", box.Controls.Cast(Of Control)().Select(Function(c) c.Text))
+                                           box.Close()
+                                       End If
+                                   End Sub
+            timer.Start()
+            form.cmdCalculatePayment.PerformClick()
+            Assert.NotNull(message)
+            Assert.False(form.cmdCalcPaymentSchedule.Enabled)
+        Finally
+            timer.Dispose()
+            form.Close()
+        End Try
+    End Sub
+
+End Class

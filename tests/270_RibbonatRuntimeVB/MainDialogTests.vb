@@ -1,0 +1,106 @@
+Imports System.Reflection
+Imports Infragistics.Win
+Imports Infragistics.Win.UltraWinTabControl
+Imports Infragistics.Win.UltraWinToolbars
+Imports Ribbon_at_Runtime_VB
+Imports Xunit
+
+Public Class MainDialogTests
+    Implements IDisposable
+
+    Private Const Instance As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+    Private ReadOnly form As New MainDialog()
+
+    Public Sub New()
+        form.Show()
+        Application.DoEvents()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        form.Close()
+    End Sub
+
+    Private ReadOnly Property Manager As UltraToolbarsManager
+        Get
+            Return form.ultraToolbarsManager1
+        End Get
+    End Property
+
+    Private ReadOnly Property Gallery As PopupGalleryTool
+        Get
+            Return DirectCast(Manager.Tools("Chart Types"), PopupGalleryTool)
+        End Get
+    End Property
+
+    Private Function LastLogLine() As String
+        Return CStr(form.lstEvents.Items(form.lstEvents.Items.Count - 1))
+    End Function
+
+    <Fact>
+    Public Sub Load_BuildsTheRibbonAndItsChartGallery()
+        Dim ribbon = Manager.Ribbon
+        Assert.True(ribbon.Visible)
+        Assert.NotNull(ribbon.ApplicationMenuButtonImage)
+        Assert.Equal({"Home", "Resizing Demo", "Horizontal Groups", "Vertical Groups", "Additional Info", "Contextual Tab"}, ribbon.Tabs.Select(Function(t) t.Key).ToArray())
+        Assert.Same(ribbon.ContextualTabGroups(0), ribbon.Tabs("Contextual Tab").ContextualTabGroup)
+        Assert.Equal(RibbonGroupLayoutAlignment.Far, ribbon.Tabs("Horizontal Groups").Groups("Far").LayoutAlignment)
+        Assert.Equal(51, Gallery.Items.Count)
+        Assert.Equal(12, Gallery.Groups.Count)
+        Assert.Equal(13, Gallery.GroupFilters.Count)
+        Assert.Equal(12, Gallery.GroupFilters("All").Groups.Count)
+        Assert.Equal("All", Gallery.SelectedGroupFilterKey)
+        Assert.Equal(QuickAccessToolbarLocation.AboveRibbon, ribbon.QuickAccessToolbar.Location)
+        Assert.Equal({"Save", "Undo", "Redo"}, ribbon.QuickAccessToolbar.Tools.Select(Function(t) t.Key).ToArray())
+        Assert.Equal(4, ribbon.ApplicationMenu.ToolAreaLeft.Tools.Count)
+        Assert.Equal("Exit", ribbon.ApplicationMenu.FooterToolbar.Tools(0).Key)
+        ' Putting the Clipboard group on the quick access toolbar was logged.
+        Assert.Contains("QuickAccessToolbarModified ToolAdded", form.lstEvents.Items.Cast(Of String)())
+        Assert.Equal(QuickAccessToolbarLocation.AboveRibbon, form.cboQatPosition.Value)
+    End Sub
+
+    <Fact>
+    Public Sub MinimizeCheckBox_MinimizesTheRibbon()
+        form.chkRibbonMinimized.Checked = True
+        Assert.True(Manager.Ribbon.IsMinimized)
+        form.chkRibbonMinimized.Checked = False
+        Assert.False(Manager.Ribbon.IsMinimized)
+    End Sub
+
+    <Fact>
+    Public Sub QatCombo_MovesTheQuickAccessToolbar()
+        form.cboQatPosition.Value = QuickAccessToolbarLocation.BelowRibbon
+        Assert.Equal(QuickAccessToolbarLocation.BelowRibbon, Manager.Ribbon.QuickAccessToolbar.Location)
+    End Sub
+
+    <Fact>
+    Public Sub ColorSchemeCombo_SetsTheSharedScheme()
+        Dim before = Office2007ColorTable.ColorScheme
+        Try
+            form.cboColorScheme.Value = Office2007ColorScheme.Black
+            Assert.Equal(Office2007ColorScheme.Black, Office2007ColorTable.ColorScheme)
+        Finally
+            Office2007ColorTable.ColorScheme = before
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SelectingARibbonTab_ShowsItsPage_AndIsLogged()
+        Manager.Ribbon.SelectedTab = Manager.Ribbon.Tabs("Vertical Groups")
+        Assert.Equal("Vertical Groups", form.ultraTabControl1.SelectedTab.Key)
+        Assert.StartsWith("AfterRibbonTabSelected", LastLogLine())
+        Assert.Contains(form.lstEvents.Items.Cast(Of String)(), Function(l) l.StartsWith("BeforeRibbonTabSelected"))
+    End Sub
+
+    <Fact>
+    Public Sub ToolClicks_AndGalleryEvents_AreLogged()
+        GetType(UltraToolbarsManager).GetMethod("ClickTool", Instance).Invoke(Manager, {Manager.Tools("Bold")})
+        Assert.StartsWith("ToolClick", LastLogLine())
+
+        GetType(UltraToolbarsManager).GetMethod("ClickGalleryItem", Instance).Invoke(Manager, {Gallery, Gallery.Items("Pie")})
+        Assert.Contains(form.lstEvents.Items.Cast(Of String)(), Function(l) l.StartsWith("GalleryToolItemClick Tool:"))
+
+        Gallery.SelectedGroupFilterKey = "Pie"
+        Assert.Equal("GalleryToolFilterChange Tool: " & Gallery.ToString() & " Filter:Pie", LastLogLine())
+    End Sub
+
+End Class

@@ -1,0 +1,1076 @@
+Imports System.IO
+Imports System.Data
+Imports System.Drawing
+Imports System.Linq
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Infragistics.Win.UltraWinGrid
+Imports Infragistics.Win.UltraWinTree
+Imports SamplesExplorer
+Imports Xunit
+
+' Forms frm51MiscFeatures .. frmExcelExport, each opened from the explorer's tree as the program
+' opens them.
+Public Class FormsATests
+
+    Private Shared Function NewExplorer() As frmMain
+        ' The data files are relative to the exe's folder.
+        Dim folder As String = Path.GetDirectoryName(New Uri(GetType(frmMain).Assembly.CodeBase).LocalPath)
+        Environment.CurrentDirectory = folder
+        ' The sample pictures are found from the exe's folder; under the test runner the exe is
+        ' the runner, so the path is pointed at the part's Graphics folder beside the tested assembly.
+        GetType(clsSamplesPath).GetField("samplesGraphicsPath", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Path.Combine(folder, "Graphics"))
+        Return New frmMain()
+    End Function
+
+    ''' <summary>Shows the explorer, selects the sample's node and returns the form it opened.</summary>
+    Private Shared Function OpenSample(Of T As Form)(ByVal explorer As frmMain, ByVal key As String) As T
+        explorer.Show()
+        ' A form that throws while opening makes the explorer show the message in a box.
+        Dim shown As List(Of String) = CloseDialogsWhile(
+            Sub()
+                For Each category As UltraTreeNode In explorer.samplesTree.Nodes
+                    For Each sample As UltraTreeNode In category.Nodes
+                        If sample.Key = key Then
+                            explorer.samplesTree.ActiveNode = sample
+                            sample.Selected = True
+                        End If
+                    Next
+                Next
+            End Sub)
+        Assert.Empty(shown)
+        Dim form As T = explorer.MdiChildren.OfType(Of T)().Last()
+        Application.DoEvents()
+        Return form
+    End Function
+
+    ''' <summary>A non-public member of the form (a WithEvents control is a property over a field).</summary>
+    Private Shared Function Field(Of T)(ByVal owner As Object, ByVal name As String) As T
+        Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+        Dim p As PropertyInfo = owner.GetType().GetProperty(name, flags)
+        If p IsNot Nothing Then Return DirectCast(p.GetValue(owner, Nothing), T)
+        Return DirectCast(owner.GetType().GetField(name, flags).GetValue(owner), T)
+    End Function
+
+    ''' <summary>The appearance picker the form opened (shown, not modal), closed by the caller.</summary>
+    Private Shared Function OpenPicker() As frmAppearancePicker
+        Return Application.OpenForms.OfType(Of frmAppearancePicker)().Last()
+    End Function
+
+    ''' <summary>Ends a shown context menu (Mono's menu tracker; Escape doesn't reach it here).</summary>
+    Private Shared Sub CloseContextMenu(ByVal menu As Menu)
+        Dim tracker As Object = GetType(Menu).GetField("tracker", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(menu)
+        If tracker IsNot Nothing Then
+            tracker.GetType().GetMethod("Deactivate", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, Type.EmptyTypes, Nothing).Invoke(tracker, Nothing)
+        End If
+    End Sub
+
+    Private Shared Sub ClosePickers()
+        For Each picker As frmAppearancePicker In Application.OpenForms.OfType(Of frmAppearancePicker)().ToList()
+            picker.Dispose()
+        Next
+    End Sub
+
+    Private Shared Sub Invoke(ByVal owner As Object, ByVal name As String, ByVal ParamArray args As Object())
+        owner.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(owner, args)
+    End Sub
+
+    ''' <summary>Runs the action while a timer closes the modal dialogs (message boxes) it opens; returns their texts.</summary>
+    Private Shared Function CloseDialogsWhile(ByVal action As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim closer As New Timer() With {.Interval = 100}
+        AddHandler closer.Tick, Sub(s, e)
+                                    For Each open As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                        texts.Add(String.Join(" ", open.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
+                                        open.DialogResult = DialogResult.Cancel
+                                        open.Close()
+                                    Next
+                                End Sub
+        closer.Start()
+        Try
+            action()
+        Finally
+            closer.Dispose()
+        End Try
+        Return texts
+    End Function
+
+    ' frmExcelExport: the grid shows the flights data file; each button exports it to its file.
+    <Fact>
+    Public Sub ExcelExport_ExportsTheFlightsToBothFormats()
+        Dim explorer As frmMain = NewExplorer()
+        Dim xls As String = Path.Combine(Path.GetTempPath(), "hg_export.xls")
+        Dim xlsx As String = Path.Combine(Path.GetTempPath(), "hg_export.xlsx")
+        File.Delete(xls)
+        File.Delete(xlsx)
+        Try
+            Dim form As frmExcelExport = OpenSample(Of frmExcelExport)(explorer, "ExcelExport")
+            Assert.Equal(5, form.UltraGrid1.Rows.Count)
+            form.exportFileName.Text = xls
+            form.exportFileNamexlsxFormat.Text = xlsx
+            Dim shown As List(Of String) = CloseDialogsWhile(Sub() form.ExportToFile.PerformClick())
+            Assert.True(File.Exists(xls))
+            CloseDialogsWhile(Sub() form.btnExportxlsxFormat.PerformClick())
+            Assert.True(New FileInfo(xlsx).Length > 0)
+            Using book As New ClosedXML.Excel.XLWorkbook(xlsx)
+                Assert.Contains(book.Worksheets.First().CellsUsed(), Function(c) c.GetString() = "Columbia")
+            End Using
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Runs the action while a timer hands each modal dialog it opens to onDialog (which closes it).</summary>
+    Private Shared Sub WithDialog(ByVal action As Action, ByVal onDialog As Action(Of Form))
+        Dim closer As New Timer() With {.Interval = 100}
+        AddHandler closer.Tick, Sub(s, e)
+                                    For Each open As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                        closer.Stop()
+                                        onDialog(open)
+                                    Next
+                                End Sub
+        closer.Start()
+        Try
+            action()
+        Finally
+            closer.Dispose()
+        End Try
+    End Sub
+
+    ' frmColumnSizing: alpha blending puts the background picture on the grid and back off.
+    <Fact>
+    Public Sub ColumnSizing_AlphaBlendingSetsAndClearsTheBackground()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmColumnSizing = OpenSample(Of frmColumnSizing)(explorer, "ColumnSizing")
+            Assert.Equal(8, form.gridColumnSizing.Rows.Count)
+            form.chkEnableAlphaBlending.Checked = True
+            Assert.NotNull(form.gridColumnSizing.DisplayLayout.Appearance.ImageBackground)
+            Assert.Equal(Infragistics.Win.AlphaBlendMode.Optimized, form.gridColumnSizing.AlphaBlendMode)
+            form.chkEnableAlphaBlending.Checked = False
+            Assert.Null(form.gridColumnSizing.DisplayLayout.Appearance.ImageBackground)
+            Assert.Equal(Infragistics.Win.AlphaBlendMode.Disabled, form.gridColumnSizing.AlphaBlendMode)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmColumnSizing: the default sizing box turns the grid's own column sizing on and off.
+    <Fact>
+    Public Sub ColumnSizing_DefaultSizingBoxSwitchesTheGridsSizing()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmColumnSizing = OpenSample(Of frmColumnSizing)(explorer, "ColumnSizing")
+            form.chkDefaultColumnSizing.Checked = False
+            Assert.Equal(AllowColSizing.None, form.gridColumnSizing.DisplayLayout.Override.AllowColSizing)
+            form.chkDefaultColumnSizing.Checked = True
+            Assert.Equal(AllowColSizing.Default, form.gridColumnSizing.DisplayLayout.Override.AllowColSizing)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmColumnSizing: auto fit resizes all columns; unchecking restores the saved layout.
+    <Fact>
+    Public Sub ColumnSizing_AutoFitAndBack()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmColumnSizing = OpenSample(Of frmColumnSizing)(explorer, "ColumnSizing")
+            form.chkAutoFillToColumn.Checked = True
+            Assert.Equal(AutoFitStyle.ResizeAllColumns, form.gridColumnSizing.DisplayLayout.AutoFitStyle)
+            form.chkAutoFillToColumn.Checked = False
+            Assert.Equal(AutoFitStyle.None, form.gridColumnSizing.DisplayLayout.AutoFitStyle)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmColumnSizing: with default sizing off, dragging a header's right edge sizes the column as the mouse moves.
+    <Fact>
+    Public Sub ColumnSizing_DraggingTheHeaderEdgeSizesTheColumnImmediately()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmColumnSizing = OpenSample(Of frmColumnSizing)(explorer, "ColumnSizing")
+            Dim grid As UltraGrid = form.gridColumnSizing
+            form.chkDefaultColumnSizing.Checked = False
+            grid.Refresh()
+            Dim column As UltraGridColumn = grid.DisplayLayout.Bands(0).Columns(1)
+            Dim width As Integer = column.Width
+            Dim edge As Rectangle = column.Header.GetUIElement().Rect
+            Dim none As New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0)
+            Dim left As New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)
+            Cursor.Position = grid.PointToScreen(New Point(edge.Right - 1, edge.Top + edge.Height \ 2))
+            Invoke(form, "gridColumnSizing_MouseMove", grid, none)
+            Invoke(form, "gridColumnSizing_MouseDown", grid, left)
+            Cursor.Position = New Point(Cursor.Position.X + 40, Cursor.Position.Y)
+            Invoke(form, "gridColumnSizing_MouseMove", grid, left)
+            Invoke(form, "gridColumnSizing_MouseUp", grid, left)
+            Assert.Equal(width + 40, column.Width)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmCustomDrawing: the track bar sets the alpha level of cells and headers.
+    <Fact>
+    Public Sub CustomDrawing_TrackBarSetsTheAlphaLevel()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmCustomDrawing = OpenSample(Of frmCustomDrawing)(explorer, "CustomDrawing")
+            Assert.Equal(10, form.gridCustomDrawing.Rows.Count)
+            form.TrackBar1.Value = 100
+            Invoke(form, "TrackBar1_Scroll", form.TrackBar1, EventArgs.Empty)
+            Assert.Equal(100S, form.gridCustomDrawing.DisplayLayout.Override.CellAppearance.AlphaLevel)
+            Assert.Equal(100S, form.gridCustomDrawing.DisplayLayout.Override.HeaderAppearance.AlphaLevel)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmCustomDrawing: the form is the grid's draw filter and draws the picture at the mouse over the data area.
+    <Fact>
+    Public Sub CustomDrawing_DrawFilterDrawsThePictureAtTheMouse()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmCustomDrawing = OpenSample(Of frmCustomDrawing)(explorer, "CustomDrawing")
+            Dim grid As UltraGrid = form.gridCustomDrawing
+            Assert.Same(form, grid.DrawFilter)
+            Cursor.Position = grid.PointToScreen(New Point(50, 50))
+            Using bitmap As New Bitmap(grid.Width, grid.Height)
+                Using g As Graphics = Graphics.FromImage(bitmap)
+                    g.Clear(Color.White)
+                    Dim params As New Infragistics.Win.UIElementDrawParams With {.Graphics = g, .Element = New RowColRegionIntersectionUIElement(grid.DisplayLayout.UIElement)}
+                    Assert.Equal(Infragistics.Win.DrawPhase.AfterDrawElement, form.GetPhasesToFilter(params))
+                    form.DrawElement(Infragistics.Win.DrawPhase.AfterDrawElement, params)
+                End Using
+                Dim p As Point = grid.PointToClient(Cursor.Position)
+                Assert.NotEqual(Color.White.ToArgb(), bitmap.GetPixel(p.X, p.Y).ToArgb())
+                Assert.Equal(Color.White.ToArgb(), bitmap.GetPixel(p.X + 30, p.Y + 30).ToArgb())
+            End Using
+            Dim other As New Infragistics.Win.UIElementDrawParams With {.Element = grid.DisplayLayout.UIElement}
+            Assert.Equal(Infragistics.Win.DrawPhase.None, form.GetPhasesToFilter(other))
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmCustomDrawing: with the box checked the cursor hides over the grid and shows again when it leaves.
+    <Fact>
+    Public Sub CustomDrawing_HideCursorOverTheGrid()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmCustomDrawing = OpenSample(Of frmCustomDrawing)(explorer, "CustomDrawing")
+            form.chkHideCursor.Checked = True
+            Invoke(form, "gridCustomDrawing_MouseEnter", form.gridCustomDrawing, EventArgs.Empty)
+            Invoke(form, "gridCustomDrawing_MouseLeave", form.gridCustomDrawing, EventArgs.Empty)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmConditionalFormatting: each rule column gets its conditions when the grid binds.
+    <Fact>
+    Public Sub ConditionalFormatting_ColumnsGetTheirConditions()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmConditionalFormatting = OpenSample(Of frmConditionalFormatting)(explorer, "ConditionalFormatting")
+            Dim band As UltraGridBand = form.UltraGrid1.DisplayLayout.Bands(0)
+            Assert.Equal(20, form.UltraGrid1.Rows.Count)
+            For Each key As String In New String() {"OperatorCondition", "FormulaCondition", "ComplementCondition", "TrueCondition"}
+                Assert.Equal(2, DirectCast(band.Columns(key).ValueBasedAppearance, Infragistics.Win.ConditionValueAppearance).Count)
+            Next
+            ' The group's two conditions make one rule.
+            Assert.Equal(1, DirectCast(band.Columns("ConditionGroup").ValueBasedAppearance, Infragistics.Win.ConditionValueAppearance).Count)
+            Assert.Null(band.Columns("UserDefinedCondition").ValueBasedAppearance)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmConditionalFormatting: the designer button opens the dialog; OK gives the user column its conditions, Cancel doesn't.
+    <Fact>
+    Public Sub ConditionalFormatting_DesignerOkSetsTheUserColumn()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmConditionalFormatting = OpenSample(Of frmConditionalFormatting)(explorer, "ConditionalFormatting")
+            Dim column As UltraGridColumn = form.UltraGrid1.DisplayLayout.Bands(0).Columns("UserDefinedCondition")
+            WithDialog(Sub() form.btnShowConditionalFormatDesigner.PerformClick(), Sub(d) d.DialogResult = DialogResult.Cancel)
+            Assert.Null(column.ValueBasedAppearance)
+            WithDialog(Sub() form.btnShowConditionalFormatDesigner.PerformClick(), Sub(d) d.DialogResult = DialogResult.OK)
+            Assert.IsType(Of Infragistics.Win.ConditionValueAppearance)(column.ValueBasedAppearance)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmConditionalFormatting: activating a cell describes its column's rule.
+    <Fact>
+    Public Sub ConditionalFormatting_ActiveCellDescribesItsRule()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmConditionalFormatting = OpenSample(Of frmConditionalFormatting)(explorer, "ConditionalFormatting")
+            Assert.Equal(Global.My.Resources.Resources.frmConditionalFormatting_NoActiveCell, form.lblInfo.Text)
+            form.UltraGrid1.ActiveCell = form.UltraGrid1.Rows(3).Cells("TrueCondition")
+            Assert.Equal(Global.My.Resources.Resources.frmConditionalFormatting_TrueCondition, form.lblInfo.Text)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmCustomEdit: entering edit mode on a space port cell shows the combo over it; picking a port sets the cell.
+    <Fact>
+    Public Sub CustomEdit_SpacePortCellEditsThroughTheCombo()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmCustomEdit = OpenSample(Of frmCustomEdit)(explorer, "CustomEdit")
+            Dim grid As UltraGrid = form.gridCustomEdit
+            Assert.Equal(6, grid.DisplayLayout.ValueLists("SpacePorts").ValueListItems.Count)
+            Dim cell As UltraGridCell = grid.Rows(0).Cells("DepartureSpaceportID")
+            grid.ActiveCell = cell
+            Assert.False(grid.PerformAction(UltraGridAction.EnterEditMode))
+            Assert.True(form.cboSpaceports.Visible)
+            Assert.Equal(cell.Value, form.cboSpaceports.SelectedValue)
+            form.cboSpaceports.SelectedValue = 4
+            Assert.Equal(4, CInt(cell.Value))
+            Invoke(form, "cboSpaceports_KeyDown", form.cboSpaceports, New KeyEventArgs(Keys.Escape))
+            Assert.False(form.cboSpaceports.Visible)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmCustomEdit: a time cell edits through the time picker; Tab moves to the next cell.
+    <Fact>
+    Public Sub CustomEdit_TimeCellEditsThroughThePicker()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmCustomEdit = OpenSample(Of frmCustomEdit)(explorer, "CustomEdit")
+            Dim grid As UltraGrid = form.gridCustomEdit
+            Dim cell As UltraGridCell = grid.Rows(1).Cells("ETD")
+            grid.ActiveCell = cell
+            grid.PerformAction(UltraGridAction.EnterEditMode)
+            Assert.True(form.dtpDate.Visible)
+            form.dtpDate.Value = New Date(2001, 1, 1, 14, 30, 0)
+            Assert.Equal(14, CDate(cell.Value).Hour)
+            Assert.Equal(30, CDate(cell.Value).Minute)
+            Invoke(form, "dtpDate_KeyDown", form.dtpDate, New KeyEventArgs(Keys.Tab))
+            Assert.NotSame(cell, grid.ActiveCell)
+            Assert.False(form.dtpDate.Visible)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmCustomEdit: alpha blending puts the background picture on the grid and back off.
+    <Fact>
+    Public Sub CustomEdit_AlphaBlending()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmCustomEdit = OpenSample(Of frmCustomEdit)(explorer, "CustomEdit")
+            form.chkEnableAlphaBlending.Checked = True
+            Assert.NotNull(form.gridCustomEdit.DisplayLayout.Appearance.ImageBackground)
+            Assert.Equal(Infragistics.Win.AlphaBlendMode.Standard, form.gridCustomEdit.AlphaBlendMode)
+            form.chkEnableAlphaBlending.Checked = False
+            Assert.Null(form.gridCustomEdit.DisplayLayout.Appearance.ImageBackground)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmAddSummaryColumn (the summary dialog for a column): picking a type and OK keeps a summary of the column.
+    <Fact>
+    Public Sub AddSummaryColumn_OkKeepsTheChosenSummary()
+        Dim host As New Form()
+        Dim grid As New UltraGrid()
+        host.Controls.Add(grid)
+        Try
+            host.Show()
+            grid.DataSource = New InvoiceData("").Customers_Invoice_Detail
+            Dim column As UltraGridColumn = grid.DisplayLayout.Bands(0).Columns("CustomerID")
+            Dim dialog As New frmAddSummaryColumn()
+            WithDialog(Sub() dialog.ShowMe(column),
+                       Sub(d)
+                           Dim f As frmAddSummaryColumn = DirectCast(d, frmAddSummaryColumn)
+                           f.cboSummaryType.SelectedItem = SummaryType.Maximum
+                           Invoke(f, "cboSummaryType_SelectionChangeCommitted", f.cboSummaryType, EventArgs.Empty)
+                           f.cmdOK.PerformClick()
+                       End Sub)
+            Dim summary As SummarySettings = column.Band.Summaries.Single()
+            Assert.Same(column, summary.SourceColumn)
+            Assert.Equal(SummaryType.Maximum, summary.SummaryType)
+        Finally
+            host.Dispose()
+        End Try
+    End Sub
+
+    ' frmAddSummaryColumn: Cancel removes a summary it added.
+    <Fact>
+    Public Sub AddSummaryColumn_CancelRemovesTheNewSummary()
+        Dim host As New Form()
+        Dim grid As New UltraGrid()
+        host.Controls.Add(grid)
+        Try
+            host.Show()
+            grid.DataSource = New InvoiceData("").Customers_Invoice_Detail
+            Dim column As UltraGridColumn = grid.DisplayLayout.Bands(0).Columns("CustomerID")
+            Dim dialog As New frmAddSummaryColumn()
+            WithDialog(Sub() dialog.ShowMe(column), Sub(d) DirectCast(d, frmAddSummaryColumn).cmdCancel.PerformClick())
+            Assert.Equal(0, column.Band.Summaries.Count)
+        Finally
+            host.Dispose()
+        End Try
+    End Sub
+
+    ' frmAppearances: the tree lists the grid's appearances; double-clicking one opens the picker on it.
+    <Fact>
+    Public Sub Appearances_DoubleClickingANodeOpensThePickerOnIt()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmAppearances = OpenSample(Of frmAppearances)(explorer, "Appearances")
+            Assert.Equal(50, form.gridAppearances.Rows.Count)
+            Assert.Equal(Global.My.Resources.Resources.frmAppearances_PreviewArea, form.gridAppearances.Rows(0).Cells("AutoPreview").Value)
+            Dim node As TreeNode = Field(Of TreeNode)(form, "m_RowAppearanceNode")
+            form.tvwAppearances.ExpandAll()
+            Dim bounds As Rectangle = node.Bounds
+            Cursor.Position = form.tvwAppearances.PointToScreen(New Point(bounds.Left + 2, bounds.Top + bounds.Height \ 2))
+            Invoke(form, "tvwAppearances_DoubleClick", form.tvwAppearances, EventArgs.Empty)
+            Assert.Same(form.gridAppearances.DisplayLayout.Override.RowAppearance, OpenPicker().propertyGrid.SelectedObject)
+        Finally
+            ClosePickers()
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmAppearances: a right click on a cell enables the cell and row items; they open the picker on that cell's or row's appearance.
+    <Fact>
+    Public Sub Appearances_ContextMenuItemsOpenThePickerOnTheClickedCell()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmAppearances = OpenSample(Of frmAppearances)(explorer, "Appearances")
+            Dim grid As UltraGrid = form.gridAppearances
+            grid.Refresh()
+            Dim cell As UltraGridCell = grid.Rows(1).Cells("LastName")
+            Dim rect As Rectangle = cell.GetUIElement(grid.ActiveRowScrollRegion, grid.ActiveColScrollRegion).Rect
+            ' The menu's Show runs its own loop (no timer ticks): a thread posts its closing to the form.
+            Using closer As New System.Threading.Timer(Sub(state) form.BeginInvoke(New Action(Sub() CloseContextMenu(form.ContextMenu1))), Nothing, 500, System.Threading.Timeout.Infinite)
+                Invoke(form, "gridAppearances_MouseDown", grid, New MouseEventArgs(MouseButtons.Right, 1, rect.X + 2, rect.Y + 2, 0))
+            End Using
+            Assert.True(form.mnuCellAppearance.Enabled)
+            Assert.True(form.mnuRowAppearance.Enabled)
+            Assert.False(form.mnuHeaderAppearance.Enabled)
+            form.mnuCellAppearance.PerformClick()
+            Assert.Same(cell.Appearance, OpenPicker().propertyGrid.SelectedObject)
+            form.mnuRowAppearance.PerformClick()
+            Assert.Same(cell.Row.Appearance, OpenPicker().propertyGrid.SelectedObject)
+        Finally
+            ClosePickers()
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmAppearances: the check box turns the grid's OS themes on and off.
+    <Fact>
+    Public Sub Appearances_ThemesBox()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmAppearances = OpenSample(Of frmAppearances)(explorer, "Appearances")
+            form.CheckBox1.Checked = True
+            Assert.Equal(Infragistics.Win.DefaultableBoolean.True, form.gridAppearances.UseOsThemes)
+            form.CheckBox1.Checked = False
+            Assert.Equal(Infragistics.Win.DefaultableBoolean.False, form.gridAppearances.UseOsThemes)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmDataErrorInfo: the table's rules mark bad values; the grid shows row and cell errors.
+    <Fact>
+    Public Sub DataErrorInfo_RulesMarkBadValues()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmDataErrorInfo = OpenSample(Of frmDataErrorInfo)(explorer, "DataErrorInfo")
+            Dim grid As UltraGrid = form.UltraGrid1
+            Assert.Equal(6, grid.Rows.Count)
+            Dim rowD As DataRow = DirectCast(grid.Rows(3).ListObject, DataRowView).Row
+            Assert.Equal(Global.My.Resources.Resources.frmDataErrorInfo_InvalidGrade, rowD.RowError)
+            Assert.Equal(Global.My.Resources.Resources.frmDataErrorInfo_GradeBelow0, rowD.GetColumnError("Grade"))
+            grid.Rows(0).Cells("Name").Value = "A1"
+            Dim rowA As DataRow = DirectCast(grid.Rows(0).ListObject, DataRowView).Row
+            Assert.Equal(Global.My.Resources.Resources.frmDataErrorInfo_NameNotLetters, rowA.GetColumnError("Name"))
+            grid.Rows(0).Cells("Grade").Value = 101
+            Assert.Equal(Global.My.Resources.Resources.frmDataErrorInfo_InvalidNameGrade, rowA.RowError)
+            grid.Rows(0).Cells("Name").Value = "Ann"
+            grid.Rows(0).Cells("Grade").Value = 100
+            Assert.Equal("", rowA.RowError)
+            Assert.Equal("GradeAverage", grid.DisplayLayout.Bands(0).Summaries.Single().Key)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmDataErrorInfo: the combo sets the grid's data error support; the buttons open the picker on the error appearances.
+    <Fact>
+    Public Sub DataErrorInfo_ComboAndAppearanceButtons()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmDataErrorInfo = OpenSample(Of frmDataErrorInfo)(explorer, "DataErrorInfo")
+            Dim o As UltraGridOverride = form.UltraGrid1.DisplayLayout.Override
+            form.ultraComboEditorDataErrorSupport.Value = SupportDataErrorInfo.None
+            Assert.Equal(SupportDataErrorInfo.None, o.SupportDataErrorInfo)
+            form.ultraButtonDataErrorCellAppearance.PerformClick()
+            Assert.Same(o.DataErrorCellAppearance, OpenPicker().propertyGrid.SelectedObject)
+            form.ultraButtonDataErrorRowAppearance.PerformClick()
+            Assert.Same(o.DataErrorRowAppearance, OpenPicker().propertyGrid.SelectedObject)
+            form.ultraButtonDataErrorRowSelectorAppearance.PerformClick()
+            Assert.Same(o.DataErrorRowSelectorAppearance, OpenPicker().propertyGrid.SelectedObject)
+        Finally
+            ClosePickers()
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmEmptyRows: the style combo and the box set the empty row settings; the buttons open the picker on their appearances.
+    <Fact>
+    Public Sub EmptyRows_SettingsAndAppearances()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmEmptyRows = OpenSample(Of frmEmptyRows)(explorer, "EmptyRows")
+            Dim settings As EmptyRowSettings = form.UltraGrid1.DisplayLayout.EmptyRowSettings
+            Assert.Equal(EmptyRowStyle.HideRowSelector, settings.Style)
+            form.ultraComboEditorStyle.Value = EmptyRowStyle.ExtendFirstCell
+            Assert.Equal(EmptyRowStyle.ExtendFirstCell, settings.Style)
+            form.ultraCheckEditorShowEmptyRows.Checked = False
+            Assert.False(settings.ShowEmptyRows)
+            form.ultraButtonEmptyAreaAppearance.PerformClick()
+            Assert.Same(settings.EmptyAreaAppearance, OpenPicker().propertyGrid.SelectedObject)
+            form.ultraButtonCellAppearance.PerformClick()
+            Assert.Same(settings.CellAppearance, OpenPicker().propertyGrid.SelectedObject)
+            form.ultraButtonRowAppearance.PerformClick()
+            Assert.Same(settings.RowAppearance, OpenPicker().propertyGrid.SelectedObject)
+            form.ultraButtonRowSelectorAppearance.PerformClick()
+            Assert.Same(settings.RowSelectorAppearance, OpenPicker().propertyGrid.SelectedObject)
+            form.ultraButtonAlternateRowApearance.PerformClick()
+            Assert.Same(settings.RowAlternateAppearance, OpenPicker().propertyGrid.SelectedObject)
+        Finally
+            ClosePickers()
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmEmptyMessage: each message choice binds the matching data (none, no rows, all rows filtered) and turns its message on.
+    <Fact>
+    Public Sub EmptyMessage_ChoicesBindTheirData()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmEmptyMessage = OpenSample(Of frmEmptyMessage)(explorer, "EmptyMessage")
+            Dim grid As UltraGrid = Field(Of UltraGrid)(form, "ultraGrid1")
+            Dim combo As Infragistics.Win.UltraWinEditors.UltraComboEditor = Field(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(form, "cmbEmptyMssgVisible")
+            Dim text As Infragistics.Win.UltraWinEditors.UltraTextEditor = Field(Of Infragistics.Win.UltraWinEditors.UltraTextEditor)(form, "txtEmptyMessage")
+            Assert.Null(grid.DataSource)
+            Assert.Equal(Infragistics.Win.DefaultableBoolean.True, grid.DisplayLayout.NoDataSourceMessageEnabled)
+            combo.SelectedIndex = 1
+            Assert.Equal(Infragistics.Win.DefaultableBoolean.True, grid.DisplayLayout.Override.NoRowsInDataSourceMessageEnabled)
+            Assert.Equal(Infragistics.Win.DefaultableBoolean.False, grid.DisplayLayout.NoDataSourceMessageEnabled)
+            Assert.Equal(0, grid.Rows.Count)
+            Assert.Equal(Global.My.Resources.Resources.frmEmptyMessage_NoRowsMsg, text.Text)
+            text.Text = "Nothing here"
+            Assert.Equal("Nothing here", grid.DisplayLayout.Override.NoRowsInDataSourceMessageText)
+            combo.SelectedIndex = 2
+            Assert.Equal(20, grid.Rows.Count)
+            Assert.Equal(Infragistics.Win.DefaultableBoolean.True, grid.DisplayLayout.Override.NoVisibleRowsMessageEnabled)
+            Assert.Equal("(Blanks)", grid.DisplayLayout.Bands(0).ColumnFilters(0).FilterConditions(0).CompareValue)
+            combo.SelectedIndex = 0
+            Assert.Null(grid.DataSource)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmEmptyMessage: the image box puts the picture behind the messages and takes it away.
+    <Fact>
+    Public Sub EmptyMessage_ImageBox()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmEmptyMessage = OpenSample(Of frmEmptyMessage)(explorer, "EmptyMessage")
+            Dim grid As UltraGrid = Field(Of UltraGrid)(form, "ultraGrid1")
+            Dim box As Infragistics.Win.UltraWinEditors.UltraCheckEditor = Field(Of Infragistics.Win.UltraWinEditors.UltraCheckEditor)(form, "chkDisplayImage")
+            box.Checked = True
+            Assert.NotNull(grid.DisplayLayout.NoDataSourceMessageAppearance.ImageBackground)
+            Assert.NotNull(grid.DisplayLayout.Override.NoVisibleRowsMessageAppearance.ImageBackground)
+            box.Checked = False
+            Assert.Null(grid.DisplayLayout.NoDataSourceMessageAppearance.ImageBackground)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmAddRow: the add row settings go to the grid.
+    <Fact>
+    Public Sub AddRow_SettingsGoToTheGrid()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmAddRow = OpenSample(Of frmAddRow)(explorer, "AddRow")
+            Dim grid As UltraGrid = form.UltraGrid1
+            Dim o As UltraGridOverride = grid.DisplayLayout.Override
+            Assert.Equal(8, grid.Rows.Count)
+            Assert.Equal(Global.My.Resources.Resources.frmAddRow_TemplateAddRowPrompt, form.ultraTextEditorAddRowPrompt.Text)
+            form.ultraComboEditorAllowAddNew.Value = AllowAddNew.TemplateOnBottom
+            Assert.Equal(AllowAddNew.TemplateOnBottom, o.AllowAddNew)
+            Assert.NotNull(grid.Rows.TemplateAddRow)
+            form.ultraComboEditorAllowAddNew.Value = AllowAddNew.No
+            Assert.Null(grid.Rows.TemplateAddRow)
+            Assert.False(form.ultraGroupBoxSeparatorGroupBox.Enabled)
+            form.ultraNumericEditorAddRowSpacingBefore.Value = 5
+            form.ultraNumericEditorAddRowSpacingAfter.Value = 7
+            Assert.Equal(5, o.TemplateAddRowSpacingBefore)
+            Assert.Equal(7, o.TemplateAddRowSpacingAfter)
+            form.ultraCheckEditorAddNewBox.Checked = True
+            Assert.False(grid.DisplayLayout.AddNewBox.Hidden)
+            form.ultraCheckEditorSeparator.Checked = Not form.ultraCheckEditorSeparator.Checked
+            form.ultraCheckEditorSeparator.Checked = True
+            Assert.Equal(SpecialRowSeparator.FixedAddRow, o.SpecialRowSeparator)
+            form.ultraNumericEditorSeparatorHeight.Value = 4
+            Assert.Equal(4, o.SpecialRowSeparatorHeight)
+            form.ultraComboEditorSpecialRowSeparatorBorderStyle.Value = Infragistics.Win.UIElementBorderStyle.Dashed
+            Assert.Equal(Infragistics.Win.UIElementBorderStyle.Dashed, o.BorderStyleSpecialRowSeparator)
+            form.ultraComboEditorSpecialRowPromptField.Value = grid.DisplayLayout.Bands(0).Columns("City")
+            Assert.Equal("City", grid.DisplayLayout.Bands(0).SpecialRowPromptField)
+            form.ultraTextEditorAddRowPrompt.Text = "Add a customer"
+            Assert.Equal("Add a customer", o.TemplateAddRowPrompt)
+            form.ultraCheckEditorSingleBand.Checked = True
+            Assert.Equal(Infragistics.Win.UltraWinGrid.ViewStyle.SingleBand, grid.DisplayLayout.ViewStyle)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmAddRow: expand all and collapse all; card view turns both off.
+    <Fact>
+    Public Sub AddRow_ExpandCollapseAndCardView()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmAddRow = OpenSample(Of frmAddRow)(explorer, "AddRow")
+            Dim grid As UltraGrid = form.UltraGrid1
+            form.ultraButtonExpandAll.PerformClick()
+            Assert.True(grid.Rows.All(Function(r) r.Expanded))
+            form.ultraButtonCollapseAll.PerformClick()
+            Assert.True(grid.Rows.All(Function(r) Not r.Expanded))
+            form.ultraCheckEditorCardView.Checked = True
+            Assert.True(grid.DisplayLayout.Bands(0).CardView)
+            Assert.False(form.ultraButtonCollapseAll.Enabled)
+            Assert.False(form.ultraButtonExpandAll.Enabled)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmAddRow: the appearance buttons open the picker on the add row appearances.
+    <Fact>
+    Public Sub AddRow_AppearanceButtons()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmAddRow = OpenSample(Of frmAddRow)(explorer, "AddRow")
+            Dim o As UltraGridOverride = form.UltraGrid1.DisplayLayout.Override
+            form.ultraButtonAddRowAppearance.PerformClick()
+            Assert.Same(o.AddRowAppearance, OpenPicker().propertyGrid.SelectedObject)
+            form.ultraButtonTemplateAddRowAppearance.PerformClick()
+            Assert.Same(o.TemplateAddRowAppearance, OpenPicker().propertyGrid.SelectedObject)
+            form.ultraButtonAddRowPromptAppearance.PerformClick()
+            Assert.Same(o.TemplateAddRowPromptAppearance, OpenPicker().propertyGrid.SelectedObject)
+            form.ultraGroupBoxSeparatorGroupBox.Enabled = True
+            form.ultraButtonSeparatorAppearance.PerformClick()
+            Assert.Same(o.SpecialRowSeparatorAppearance, OpenPicker().propertyGrid.SelectedObject)
+        Finally
+            ClosePickers()
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmAccessView: expanding a flight shows its travelers in the inner grid under the row; collapsing parks it off-screen.
+    <Fact>
+    Public Sub AccessView_ExpandingAFlightShowsItsTravelers()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmAccessView = OpenSample(Of frmAccessView)(explorer, "AccessView")
+            Dim outer As UltraGrid = form.gridAccessViewOuter
+            Dim inner As UltraGrid = form.gridAccessViewInner
+            Assert.Equal(20, outer.Rows.Count)
+            outer.Refresh()
+            Dim row As UltraGridRow = outer.Rows(1)
+            row.Expanded = True
+            Assert.True(row.Expanded)
+            Assert.True(inner.Visible)
+            Assert.Equal(3, inner.Rows.Count)
+            Assert.True(inner.Rows.All(Function(r) CInt(r.Cells("FlightID").Value) = 2))
+            Assert.True(inner.Top > outer.Top)
+            Assert.True(row.RowSpacingAfter > 0)
+            row.Expanded = False
+            Assert.Equal(-25000, inner.Left)
+            Assert.Equal(0, row.RowSpacingAfter)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmAccessView: the boxes show the add-new boxes and the background pictures.
+    <Fact>
+    Public Sub AccessView_AddNewBoxesAndAlphaBlending()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmAccessView = OpenSample(Of frmAccessView)(explorer, "AccessView")
+            form.chkAddNewBoxes.Checked = True
+            Assert.False(form.gridAccessViewOuter.DisplayLayout.AddNewBox.Hidden)
+            form.chkAddNewBoxes.Checked = False
+            Assert.True(form.gridAccessViewOuter.DisplayLayout.AddNewBox.Hidden)
+            form.chkEnableAlphaBlending.Checked = True
+            Assert.NotNull(form.gridAccessViewOuter.DisplayLayout.Appearance.ImageBackground)
+            Assert.Equal(Infragistics.Win.AlphaBlendMode.Standard, form.gridAccessViewOuter.AlphaBlendMode)
+            form.chkEnableAlphaBlending.Checked = False
+            Assert.Null(form.gridAccessViewInner.DisplayLayout.Appearance.ImageBackground)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmColumnPinningRight: the flights are bound; each option pins its column on the right or unpins it.
+    <Fact>
+    Public Sub ColumnPinningRight_OptionsPinColumnsOnTheRight()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmColumnPinningRight = OpenSample(Of frmColumnPinningRight)(explorer, "ColumnPinningRight")
+            Dim grid As UltraGrid = Field(Of UltraGrid)(form, "ultraGrid1")
+            Dim columns As ColumnsCollection = grid.DisplayLayout.Bands(0).Columns
+            Assert.Equal(15, grid.Rows.Count)
+            Dim departureCity As Infragistics.Win.UltraWinEditors.UltraOptionSet = Field(Of Infragistics.Win.UltraWinEditors.UltraOptionSet)(form, "optDepartureCity")
+            departureCity.Value = True
+            Assert.Equal(Infragistics.Win.DefaultableBoolean.True, columns("Departure_City").Header.FixOnRight)
+            departureCity.Value = False
+            Assert.Equal(Infragistics.Win.DefaultableBoolean.False, columns("Departure_City").Header.FixOnRight)
+            Field(Of Infragistics.Win.UltraWinEditors.UltraOptionSet)(form, "optComments").Value = True
+            Assert.Equal(Infragistics.Win.DefaultableBoolean.True, columns("Comments").Header.FixOnRight)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmCutCopyPaste: copy and paste selected cells through the clipboard; undo and redo the paste; cut and delete clear cells.
+    <Fact>
+    Public Sub CutCopyPaste_CopyPasteUndoRedoCutDelete()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmCutCopyPaste = OpenSample(Of frmCutCopyPaste)(explorer, "CutCopyPaste")
+            Dim grid As UltraGrid = form.UltraGrid1
+            Assert.Equal(20, grid.Rows.Count)
+            grid.Selected.Cells.Add(grid.Rows(0).Cells("CompanyName"))
+            grid.Selected.Cells.Add(grid.Rows(0).Cells("ContactName"))
+            form.btnCopy.PerformClick()
+            Assert.Equal("Alpha Outfitters" & vbTab & "Maria Berg", Clipboard.GetText().TrimEnd())
+            Assert.True(form.btnPaste.Enabled)
+            grid.Selected.Cells.Clear()
+            grid.Selected.Cells.Add(grid.Rows(2).Cells("CompanyName"))
+            form.btnPaste.PerformClick()
+            Assert.Equal("Alpha Outfitters", grid.Rows(2).Cells("CompanyName").Value)
+            Assert.Equal("Maria Berg", grid.Rows(2).Cells("ContactName").Value)
+            Assert.True(form.btnUndo.Enabled)
+            form.btnUndo.PerformClick()
+            Assert.Equal("Corner Cheese Shop", grid.Rows(2).Cells("CompanyName").Value)
+            Assert.True(form.btnRedo.Enabled)
+            form.btnRedo.PerformClick()
+            Assert.Equal("Maria Berg", grid.Rows(2).Cells("ContactName").Value)
+            form.btnCut.PerformClick()
+            Assert.Equal("Alpha Outfitters", Clipboard.GetText().TrimEnd())
+            Assert.Equal(DBNull.Value, grid.Rows(2).Cells("CompanyName").Value)
+            grid.Selected.Cells.Clear()
+            grid.Selected.Cells.Add(grid.Rows(4).Cells("City"))
+            form.btnDelete.PerformClick()
+            Assert.Equal(DBNull.Value, grid.Rows(4).Cells("City").Value)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmColumnChooser: the combos set the chooser's style and band support; the column settings exclude a column and give its caption.
+    <Fact>
+    Public Sub ColumnChooser_SettingsGoToTheChooserAndColumns()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmColumnChooser = OpenSample(Of frmColumnChooser)(explorer, "ColumnChooser")
+            Assert.Equal(20, form.UltraGrid1.Rows.Count)
+            form.ultraComboEditorStyle.Value = ColumnChooserStyle.AllColumnsWithCheckBoxes
+            Assert.Equal(ColumnChooserStyle.AllColumnsWithCheckBoxes, form.ultraGridColumnChooser1.Style)
+            form.ultraComboEditorMultipleBandSupport.Value = MultipleBandSupport.DisplayColumnsFromAllBands
+            Assert.Equal(MultipleBandSupport.DisplayColumnsFromAllBands, form.ultraGridColumnChooser1.MultipleBandSupport)
+            Dim city As UltraGridColumn = form.UltraGrid1.DisplayLayout.Bands(0).Columns("City")
+            form.ultraComboEditorColumn.Value = city
+            Assert.Equal("City", form.ultraTextEditorColumnCaption.Text)
+            form.ultraCheckEditorExcludeFromColumnChooser.Checked = True
+            Assert.Equal(ExcludeFromColumnChooser.True, city.ExcludeFromColumnChooser)
+            form.ultraTextEditorColumnCaption.Text = "Town"
+            Assert.Equal("Town", city.ColumnChooserCaption)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmColumnChooser: the first grid's chooser dialog takes the form's settings; the second grid opens the custom chooser, which hides columns.
+    <Fact>
+    Public Sub ColumnChooser_DialogsOfBothGrids()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmColumnChooser = OpenSample(Of frmColumnChooser)(explorer, "ColumnChooser")
+            form.ultraComboEditorStyle.Value = ColumnChooserStyle.AllColumnsWithCheckBoxes
+            form.UltraGrid1.ShowColumnChooser()
+            Dim dialog As ColumnChooserDialog = Application.OpenForms.OfType(Of ColumnChooserDialog)().Single()
+            Assert.Equal(ColumnChooserStyle.AllColumnsWithCheckBoxes, dialog.ColumnChooserControl.Style)
+            Assert.False(dialog.ColumnChooserControl.SyncLookWithSourceGrid)
+            dialog.Dispose()
+            form.UltraGrid2.ShowColumnChooser()
+            Assert.Empty(Application.OpenForms.OfType(Of ColumnChooserDialog)())
+            Dim custom As CustomColumnChooser = Application.OpenForms.OfType(Of CustomColumnChooser)().Single()
+            Assert.Same(form.UltraGrid2, custom.Grid)
+            Dim list As CheckedListBox = custom.ColumnChooserControl.Controls.OfType(Of CheckedListBox)().Single()
+            Assert.Equal(11, list.Items.Count)
+            list.SetItemChecked(1, False)
+            Assert.True(form.UltraGrid2.DisplayLayout.Bands(0).Columns(1).Hidden)
+            custom.Dispose()
+            Invoke(form, "UltraButtonShowCustomColumnChooserDlg_Click", form.ultraButtonShowCustomColumnChooserDlg, EventArgs.Empty)
+            Assert.Single(Application.OpenForms.OfType(Of CustomColumnChooser)())
+        Finally
+            For Each f As Form In Application.OpenForms.OfType(Of CustomColumnChooser)().ToList()
+                f.Dispose()
+            Next
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmCheckboxInHeaders: check all and uncheck all set the check box columns of both bands (the string column through its data filter).
+    <Fact>
+    Public Sub CheckboxInHeaders_CheckAllAndUncheckAll()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmCheckboxInHeaders = OpenSample(Of frmCheckboxInHeaders)(explorer, "CheckboxInHeaders")
+            Dim grid As UltraGrid = Field(Of UltraGrid)(form, "ultraGrid1")
+            Assert.True(grid.Rows.Count > 0)
+            Field(Of Infragistics.Win.Misc.UltraButton)(form, "btnCheckAll").PerformClick()
+            Dim row As UltraGridRow = grid.Rows(0)
+            Assert.Equal(True, row.Cells("Bool").Value)
+            Assert.Equal("Y", row.Cells("String").Value)
+            Assert.Equal("Y", row.Cells("Actual String Value").Value)
+            Dim child As UltraGridRow = row.ChildBands(0).Rows(0)
+            Assert.Equal(True, child.Cells("Child Bool").Value)
+            Field(Of Infragistics.Win.Misc.UltraButton)(form, "btnUncheckAll").PerformClick()
+            Assert.Equal(False, row.Cells("Bool").Value)
+            Assert.Equal("N", row.Cells("String").Value)
+            Assert.Equal(False, child.Cells("Child Bool").Value)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmCheckboxInHeaders: with rows-collection synchronization the child columns are set through each parent's rows.
+    <Fact>
+    Public Sub CheckboxInHeaders_RowsCollectionSynchronization()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmCheckboxInHeaders = OpenSample(Of frmCheckboxInHeaders)(explorer, "CheckboxInHeaders")
+            Dim grid As UltraGrid = Field(Of UltraGrid)(form, "ultraGrid1")
+            Field(Of Infragistics.Win.UltraWinEditors.UltraOptionSet)(form, "optCheckBoxSynchronization").Value = HeaderCheckBoxSynchronization.RowsCollection
+            Assert.Equal(HeaderCheckBoxSynchronization.RowsCollection, grid.DisplayLayout.Override.HeaderCheckBoxSynchronization)
+            Field(Of Infragistics.Win.Misc.UltraButton)(form, "btnCheckAll").PerformClick()
+            For Each row As UltraGridRow In grid.Rows
+                Assert.True(row.ChildBands(0).Rows.All(Function(c) CBool(c.Cells("Child Bool").Value)))
+            Next
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmCheckboxInHeaders: the option sets set the header check box settings; a change made on the grid shows in the option set.
+    <Fact>
+    Public Sub CheckboxInHeaders_OptionSetsAndGridChanges()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmCheckboxInHeaders = OpenSample(Of frmCheckboxInHeaders)(explorer, "CheckboxInHeaders")
+            Dim o As UltraGridOverride = Field(Of UltraGrid)(form, "ultraGrid1").DisplayLayout.Override
+            Dim alignment As Infragistics.Win.UltraWinEditors.UltraOptionSet = Field(Of Infragistics.Win.UltraWinEditors.UltraOptionSet)(form, "optCheckBoxAlignment")
+            alignment.Value = HeaderCheckBoxAlignment.Right
+            Assert.Equal(HeaderCheckBoxAlignment.Right, o.HeaderCheckBoxAlignment)
+            Field(Of Infragistics.Win.UltraWinEditors.UltraOptionSet)(form, "optCheckBoxVisiblity").Value = HeaderCheckBoxVisibility.Always
+            Assert.Equal(HeaderCheckBoxVisibility.Always, o.HeaderCheckBoxVisibility)
+            o.HeaderCheckBoxAlignment = HeaderCheckBoxAlignment.Top
+            Assert.Equal(HeaderCheckBoxAlignment.Top, alignment.Value)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmCheckboxInHeaders: fixed headers and hiding the captions.
+    <Fact>
+    Public Sub CheckboxInHeaders_FixedHeadersAndCaptions()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmCheckboxInHeaders = OpenSample(Of frmCheckboxInHeaders)(explorer, "CheckboxInHeaders")
+            Dim grid As UltraGrid = Field(Of UltraGrid)(form, "ultraGrid1")
+            Dim fixedHeaders As Infragistics.Win.UltraWinEditors.UltraCheckEditor = Field(Of Infragistics.Win.UltraWinEditors.UltraCheckEditor)(form, "chkFixedHeaders")
+            fixedHeaders.Checked = True
+            Assert.Equal(HeaderPlacement.FixedOnTop, grid.DisplayLayout.Override.HeaderPlacement)
+            fixedHeaders.Checked = False
+            Assert.NotEqual(HeaderPlacement.FixedOnTop, grid.DisplayLayout.Override.HeaderPlacement)
+            Dim captions As Infragistics.Win.UltraWinEditors.UltraCheckEditor = Field(Of Infragistics.Win.UltraWinEditors.UltraCheckEditor)(form, "chkShowHeaderCaptions")
+            captions.Checked = True
+            captions.Checked = False
+            Assert.Equal(String.Empty, grid.DisplayLayout.Bands(0).Columns("Bool").Header.Caption)
+            captions.Checked = True
+            Assert.Equal("Bool", grid.DisplayLayout.Bands(0).Columns("Bool").Header.Caption)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' HeaderCheckBoxCreationFilter: it puts a check box in the header of a true/false column; clicking it raises CheckChanged.
+    <Fact>
+    Public Sub HeaderCheckBoxCreationFilter_ClickRaisesCheckChanged()
+        Dim host As New Form() With {.Size = New Size(500, 300)}
+        Dim grid As New UltraGrid() With {.Dock = DockStyle.Fill}
+        host.Controls.Add(grid)
+        Try
+            host.Show()
+            Dim table As New DataTable()
+            table.Columns.Add("Name", GetType(String))
+            table.Columns.Add("Done", GetType(Boolean))
+            table.Rows.Add("a", False)
+            grid.DataSource = table
+            Dim filter As New HeaderCheckBoxCreationFilter()
+            Dim raised As HeaderCheckBoxCreationFilter.HeaderCheckBoxEventArgs = Nothing
+            AddHandler filter.CheckChanged, Sub(s, e) raised = e
+            grid.CreationFilter = filter
+            grid.Refresh()
+            Dim header As Infragistics.Win.UIElement = grid.DisplayLayout.Bands(0).Columns("Done").Header.GetUIElement()
+            Dim box As Infragistics.Win.CheckBoxUIElement = DirectCast(header.GetDescendant(GetType(Infragistics.Win.CheckBoxUIElement)), Infragistics.Win.CheckBoxUIElement)
+            Assert.NotNull(box)
+            Assert.Null(grid.DisplayLayout.Bands(0).Columns("Name").Header.GetUIElement().GetDescendant(GetType(Infragistics.Win.CheckBoxUIElement)))
+            Dim center As Point = New Point(box.Rect.X + box.Rect.Width \ 2, box.Rect.Y + box.Rect.Height \ 2)
+            GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, center.X, center.Y, 0)})
+            Assert.NotNull(raised)
+            Assert.Equal("Done", raised.Column.Key)
+            Assert.Equal(CheckState.Checked, raised.CurrentCheckState)
+        Finally
+            host.Dispose()
+        End Try
+    End Sub
+
+    ' frmColumnStyles: a column for each style with its value lists and drop-down; picking a style activates its cell and describes it.
+    <Fact>
+    Public Sub ColumnStyles_PickingAStyleActivatesItsCell()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmColumnStyles = OpenSample(Of frmColumnStyles)(explorer, "ColumnStyles")
+            Dim grid As UltraGrid = form.UltraGrid1
+            Dim band As UltraGridBand = grid.DisplayLayout.Bands(0)
+            Assert.Equal(Infragistics.Win.UltraWinGrid.ColumnStyle.DropDownCalendar, band.Columns("DropDownCalendar").Style)
+            Assert.Same(form.uddStateList, band.Columns("DropDown/Multi-column bound dropdown").ValueList)
+            Assert.True(form.uddStateList.ItemCount > 0)
+            Assert.True(grid.DisplayLayout.ValueLists("Presidents").ValueListItems.Count > 0)
+            grid.ActiveRow = grid.Rows(0)
+            form.cboColumnStyle.Text = "Edit"
+            form.cboColumnStyle.SelectedIndex = form.cboColumnStyle.FindStringExact("Edit")
+            Assert.Equal("Edit", grid.ActiveCell.Column.Key)
+            Assert.Equal(Global.My.Resources.Resources.frmColumnStyles_EditDescription, form.lblDescription.Text)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmColumnStyles: auto edit, the button display combo and auto fit go to the grid's columns and layout.
+    <Fact>
+    Public Sub ColumnStyles_AutoEditButtonsAndAutoFit()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmColumnStyles = OpenSample(Of frmColumnStyles)(explorer, "ColumnStyles")
+            Dim band As UltraGridBand = form.UltraGrid1.DisplayLayout.Bands(0)
+            form.chkAutoEdit.Checked = Not form.chkAutoEdit.Checked
+            form.chkAutoEdit.Checked = True
+            Assert.Equal(Infragistics.Win.AutoCompleteMode.Append, band.Columns("Edit").AutoCompleteMode)
+            form.chkAutoEdit.Checked = False
+            Assert.Equal(Infragistics.Win.AutoCompleteMode.None, band.Columns("DropDown").AutoCompleteMode)
+            form.cboButtonWhenToDisplay.SelectedIndex = 1
+            Assert.Equal(CType(1, Infragistics.Win.UltraWinGrid.ButtonDisplayStyle), band.Columns("Button").ButtonDisplayStyle)
+            form.chkAutoFillToColumn.Checked = True
+            Assert.Equal(AutoFitStyle.ResizeAllColumns, form.UltraGrid1.DisplayLayout.AutoFitStyle)
+            form.chkAutoFillToColumn.Checked = False
+            Assert.Equal(AutoFitStyle.None, form.UltraGrid1.DisplayLayout.AutoFitStyle)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frm53MiscFeatures: hot tracking tab: the grid gets its hot tracking appearances; the buttons open the picker on them.
+    <Fact>
+    Public Sub MiscFeatures53_HotTrackingTab()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frm53MiscFeatures = OpenSample(Of frm53MiscFeatures)(explorer, "MiscFeatures53")
+            form.tabControl.SelectedTab = form.tabControl.Tabs("HotTrackingAppearances")
+            Dim o As UltraGridOverride = form.grid.DisplayLayout.Override
+            Assert.Equal(Color.LightBlue, o.HotTrackCellAppearance.BackColor)
+            Assert.Equal(Color.DarkRed, o.HotTrackHeaderAppearance.BackColor)
+            Assert.Equal(Global.My.Resources.Resources.Frm53_HotTrackingAppearances_Description_Updated & Environment.NewLine & Environment.NewLine & Global.My.Resources.Resources.Frm53_HotTrackingAppearances_Description, form.lblExplanation.Text)
+            Invoke(form, "BtnHotTrackRowAppearance_Click", form.btnHotTrackRowAppearance, EventArgs.Empty)
+            Assert.Same(o.HotTrackRowAppearance, OpenPicker().propertyGrid.SelectedObject)
+            Invoke(form, "BtnHotTrackRowSelectorAppearance_Click", form.btnHotTrackRowSelectorAppearance, EventArgs.Empty)
+            Assert.Same(o.HotTrackRowSelectorAppearance, OpenPicker().propertyGrid.SelectedObject)
+            Invoke(form, "BtnHotTrackCellAppearance_Click", form.btnHotTrackCellAppearance, EventArgs.Empty)
+            Assert.Same(o.HotTrackCellAppearance, OpenPicker().propertyGrid.SelectedObject)
+            Invoke(form, "BtnHotTrackRowCellAppearance_Click", form.btnHotTrackRowCellAppearance, EventArgs.Empty)
+            Assert.Same(o.HotTrackRowCellAppearance, OpenPicker().propertyGrid.SelectedObject)
+            Invoke(form, "BtnHotTrackHeaderAppearance_Click", form.btnHotTrackHeaderAppearance, EventArgs.Empty)
+            Assert.Same(o.HotTrackHeaderAppearance, OpenPicker().propertyGrid.SelectedObject)
+            Invoke(form, "btnHotTrackGroupByRowAppearance_Click", form.btnHotTrackGroupByRowAppearance, EventArgs.Empty)
+            Assert.Same(o.GroupByRowHotTrackAppearance, OpenPicker().propertyGrid.SelectedObject)
+        Finally
+            ClosePickers()
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frm53MiscFeatures: non-repeating headers tab: three bands, expanded and sorted; the placement combo sets the header placement.
+    <Fact>
+    Public Sub MiscFeatures53_NonRepeatingHeadersTab()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frm53MiscFeatures = OpenSample(Of frm53MiscFeatures)(explorer, "MiscFeatures53")
+            form.tabControl.SelectedTab = form.tabControl.Tabs("NonRepeatingHeaders")
+            Dim grid As UltraGrid = form.grid
+            Assert.Equal(3, grid.DisplayLayout.Bands.Count)
+            Assert.True(grid.Rows(0).Expanded)
+            Assert.Equal(1, grid.DisplayLayout.Bands(0).SortedColumns.Count)
+            Assert.Equal(Global.My.Resources.Resources.Frm53_NonRepeatingHeaders_Description, form.lblExplanation.Text)
+            Dim row As UltraGridRow = form.cmbHeaderPlacement.Rows.Cast(Of UltraGridRow)().First(Function(r) CStr(r.ListObject) = "FixedOnTop")
+            form.cmbHeaderPlacement.SelectedRow = row
+            Assert.Equal(HeaderPlacement.FixedOnTop, grid.DisplayLayout.Override.HeaderPlacement)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frm53MiscFeatures: tooltips tab: a sum summary, header and row tooltips.
+    <Fact>
+    Public Sub MiscFeatures53_TooltipsTab()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frm53MiscFeatures = OpenSample(Of frm53MiscFeatures)(explorer, "MiscFeatures53")
+            form.tabControl.SelectedTab = form.tabControl.Tabs("HeaderRowSummaryTooltips")
+            Dim grid As UltraGrid = form.grid
+            Dim summary As SummarySettings = grid.DisplayLayout.Bands(0).Summaries("sum")
+            Dim caption As String = grid.DisplayLayout.Bands(0).Columns(0).Header.Caption
+            Assert.Equal(String.Format(Global.My.Resources.Resources.Frm53MiscFeatures_SumOfColumn, caption), summary.ToolTipText)
+            Assert.Equal(summary.ToolTipText, grid.Rows.SummaryValues("sum").ToolTipText)
+            Assert.Equal(String.Format(Global.My.Resources.Resources.Frm53MiscFeatures_TooltipColumn, caption), grid.DisplayLayout.Bands(0).Columns(0).Header.ToolTipText)
+            Assert.Equal(String.Format(Global.My.Resources.Resources.Frm53MiscFeatures_TooltipIndexRow, 2), grid.Rows(2).ToolTipText)
+            Assert.False(form.grpBoxControlPanel.Visible)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+End Class

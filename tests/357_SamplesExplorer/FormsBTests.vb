@@ -1,0 +1,674 @@
+Imports System.Collections.Generic
+Imports System.Drawing
+Imports System.IO
+Imports System.Windows.Forms
+Imports Infragistics.Win.UltraWinGrid
+Imports System.Reflection
+Imports Infragistics.Win.UltraWinTree
+Imports SamplesExplorer
+Imports Xunit
+
+' The explorer's forms frmExcelFiltering .. frmXSD: each opens from the explorer and its handlers run.
+Public Class FormsBTests
+
+    Shared Sub New()
+        ' The explorer looks for its Graphics folder from the running exe, which here is the test
+        ' runner: the path is pointed at the part's Graphics folder beside the tested assembly.
+        Dim folder As String = Path.GetDirectoryName(New Uri(GetType(frmMain).Assembly.CodeBase).LocalPath)
+        GetType(clsSamplesPath).GetField("samplesGraphicsPath", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Path.Combine(folder, "Graphics"))
+    End Sub
+
+    Private Shared Function NewExplorer() As frmMain
+        Environment.CurrentDirectory = Path.GetDirectoryName(New Uri(GetType(frmMain).Assembly.CodeBase).LocalPath)
+        Return New frmMain()
+    End Function
+
+    ' The designer's controls are private WithEvents members of the forms.
+    Private Shared Function Ctl(ByVal f As Object, ByVal name As String) As Object
+        Dim p As PropertyInfo = f.GetType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        If p IsNot Nothing Then Return p.GetValue(f, Nothing)
+        Return f.GetType.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f)
+    End Function
+
+    Private Shared Function Grid(ByVal f As Object, Optional ByVal name As String = "UltraGrid1") As UltraGrid
+        Return CType(Ctl(f, name), UltraGrid)
+    End Function
+
+    ' Calls one of the form's (private) handlers.
+    Private Shared Function Invoke(ByVal f As Object, ByVal name As String, ByVal ParamArray args As Object()) As Object
+        Return f.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, args)
+    End Function
+
+    ' Selects the sample's node in the explorer's tree and returns the form it opened.
+    Private Shared Function OpenFromExplorer(ByVal explorer As frmMain, ByVal key As String) As Form
+        For Each category As UltraTreeNode In explorer.samplesTree.Nodes
+            For Each sample As UltraTreeNode In category.Nodes
+                If sample.Key = key Then
+                    explorer.samplesTree.ActiveNode = sample
+                    sample.Selected = True
+                    For Each f As Form In explorer.MdiChildren
+                        If f.GetType.ToString = sample.Tag.ToString Then Return f
+                    Next
+                End If
+            Next
+        Next
+        Return Nothing
+    End Function
+
+    <Theory>
+    <InlineData("RepetitivePaste", GetType(frmRepetitivePaste))>
+    <InlineData("FilterChangedEvents", GetType(frmFilterChangedEvents))>
+    <InlineData("ExcelFiltering", GetType(frmExcelFiltering))>
+    <InlineData("ExternalFiltering", GetType(frmExternalFiltering))>
+    <InlineData("UltraDataSource1", GetType(frmUltraDataSource1))>
+    <InlineData("UltraDataSource2", GetType(frmUltraDataSource2))>
+    <InlineData("RotatedText", GetType(frmRotatedText))>
+    <InlineData("RowProperties", GetType(frmRowProperties))>
+    <InlineData("ExtendedMatching", GetType(frmExtendedMatching))>
+    <InlineData("UltraDropDown", GetType(frmUltraDropDown))>
+    <InlineData("XSD", GetType(frmXSD))>
+    <InlineData("PrintDemo", GetType(frmPrintDemo))>
+    <InlineData("Layouts", GetType(frmLayouts))>
+    <InlineData("RotatedHeaders", GetType(frmRotatedHeaders))>
+    <InlineData("SpecialEffects", GetType(frmSpecialEffects))>
+    <InlineData("SiblingBandOrder", GetType(frmSiblingBandOrder))>
+    <InlineData("FixedHeaders", GetType(frmFixedHeaders))>
+    Public Sub SampleOpensFromTheExplorer(ByVal key As String, ByVal formType As Type)
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            explorer.Show()
+            Dim f As Form = OpenFromExplorer(explorer, key)
+            Assert.NotNull(f)
+            Assert.IsType(formType, f)
+            Assert.True(f.Visible)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RepetitivePasteBindsBlankRowsAndAllowsMultiCellPaste()
+        Dim f As New frmRepetitivePaste()
+        Try
+            f.Show()
+            Assert.Equal(12, Grid(f, "gridData").Rows.Count)
+            Assert.Equal(Infragistics.Win.UltraWinGrid.CellClickAction.CellSelect, Grid(f, "gridData").DisplayLayout.Override.CellClickAction)
+            Assert.Equal(AllowMultiCellOperation.All, Grid(f, "gridData").DisplayLayout.Override.AllowMultiCellOperations)
+            ' A user close only hides the form.
+            f.Close()
+            Assert.False(f.IsDisposed)
+            Assert.False(f.Visible)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FilterChangedEventsMarksRatesBelowOneWhileAFilterIsSet()
+        Dim f As New frmFilterChangedEvents()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f, "gridData")
+            Assert.Equal(18, g.Rows.Count)
+            Assert.True(g.DisplayLayout.Bands(0).Columns(0).Hidden)
+            Dim filter As ColumnFilter = g.DisplayLayout.Bands(0).ColumnFilters("Rate")
+            filter.FilterConditions.Add(FilterComparisionOperator.LessThan, 1)
+            Invoke(f, "gridData_AfterRowFilterChanged", g, New AfterRowFilterChangedEventArgs() With {.Rows = g.Rows})
+            For Each row As UltraGridRow In g.Rows
+                Dim expected As Color = If(Double.Parse(row.Cells(5).Value.ToString()) < 1, Color.Salmon, Color.Empty)
+                Assert.Equal(expected, row.Appearance.BackColor)
+            Next
+            ' With no condition left the colors are cleared.
+            filter.FilterConditions.Clear()
+            Invoke(f, "gridData_AfterRowFilterChanged", g, New AfterRowFilterChangedEventArgs() With {.Rows = g.Rows})
+            For Each row As UltraGridRow In g.Rows
+                Assert.Equal(Color.Empty, row.Appearance.BackColor)
+            Next
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ExcelFilteringComboSwitchesTheFilterListBehavior()
+        Dim f As New frmExcelFiltering()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f, "gridData")
+            Dim provider As Infragistics.Win.SupportDialogs.FilterUIProvider.UltraGridFilterUIProvider = CType(Ctl(f, "ultraGridFilterUIProvider1"), Infragistics.Win.SupportDialogs.FilterUIProvider.UltraGridFilterUIProvider)
+            Assert.Equal(54, g.Rows.Count)
+            Assert.Same(provider, g.DisplayLayout.Override.FilterUIProvider)
+            Assert.Equal(FilterUIType.HeaderIcons, g.DisplayLayout.Override.FilterUIType)
+            ' Load picked the first item.
+            Assert.Equal(OperandListFilterBehavior.HideImpossibleItems, provider.OperandListFilterBehavior)
+            Dim combo As Infragistics.Win.UltraWinEditors.UltraComboEditor = CType(Ctl(f, "cboFunctionality"), Infragistics.Win.UltraWinEditors.UltraComboEditor)
+            combo.SelectedIndex = 1
+            Assert.Equal(OperandListFilterBehavior.AllPossibleItems, provider.OperandListFilterBehavior)
+            combo.SelectedIndex = 0
+            Assert.Equal(OperandListFilterBehavior.HideImpossibleItems, provider.OperandListFilterBehavior)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ExternalFilteringFiltersTheDataSourceRows()
+        Dim f As New frmExternalFiltering()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f)
+            Dim uds As Infragistics.Win.UltraWinDataSource.UltraDataSource = CType(Ctl(f, "UltraDataSource1"), Infragistics.Win.UltraWinDataSource.UltraDataSource)
+            Assert.Equal(50001, uds.Rows.Count)
+            Dim textColumn As UltraGridColumn = g.DisplayLayout.Bands(0).Columns("Text")
+            Dim filter As ColumnFilter = g.DisplayLayout.Bands(0).ColumnFilters(textColumn)
+            filter.FilterConditions.Add(FilterComparisionOperator.StartsWith, "B")
+            Invoke(f, "UltraGrid1_AfterRowFilterChanged", g, New AfterRowFilterChangedEventArgs() With {.Column = textColumn, .NewColumnFilter = filter})
+            Dim count As Integer = uds.Rows.Count
+            Assert.InRange(count, 1, 50000)
+            For i As Integer = 0 To Math.Min(count, 50) - 1
+                Assert.StartsWith("B", uds.Rows(i)("Text").ToString())
+            Next
+            ' A second column's filter narrows the rows further.
+            Dim idColumn As UltraGridColumn = g.DisplayLayout.Bands(0).Columns("ID")
+            Dim idFilter As ColumnFilter = g.DisplayLayout.Bands(0).ColumnFilters(idColumn)
+            idFilter.FilterConditions.Add(FilterComparisionOperator.GreaterThan, 105)
+            Invoke(f, "UltraGrid1_AfterRowFilterChanged", g, New AfterRowFilterChangedEventArgs() With {.Column = idColumn, .NewColumnFilter = idFilter})
+            Assert.True(uds.Rows.Count <= count)
+            For i As Integer = 0 To Math.Min(uds.Rows.Count, 50) - 1
+                Assert.True(CInt(uds.Rows(i)("ID")) > 105)
+            Next
+            ' Clearing a filter brings back every row.
+            idFilter.FilterConditions.Clear()
+            Invoke(f, "UltraGrid1_AfterRowFilterChanged", g, New AfterRowFilterChangedEventArgs() With {.Column = idColumn, .NewColumnFilter = idFilter})
+            Assert.Equal(50001, uds.Rows.Count)
+            ' The filter drop-down loses its custom and blanks entries and gets the letters.
+            Dim list As New Infragistics.Win.ValueList()
+            list.ValueListItems.Add("(Custom)")
+            list.ValueListItems.Add("(Blanks)")
+            list.ValueListItems.Add("(NonBlanks)")
+            list.ValueListItems.Add("(All)")
+            Invoke(f, "UltraGrid1_BeforeRowFilterDropDownPopulate", g, New BeforeRowFilterDropDownPopulateEventArgs() With {.Column = textColumn, .ValueList = list})
+            Assert.Equal(New String() {"(All)", "B", "G", "M", "Q"}, list.ValueListItems.Select(Function(item) item.DisplayText).ToArray())
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UltraDataSource1GivesAMillionRowsOnRequest()
+        Dim f As New frmUltraDataSource1()
+        Try
+            f.Show()
+            Dim uds As Infragistics.Win.UltraWinDataSource.UltraDataSource = CType(Ctl(f, "UltraDataSource1"), Infragistics.Win.UltraWinDataSource.UltraDataSource)
+            Assert.Equal(1000000, uds.Rows.Count)
+            Assert.Equal(11, uds.Band.Columns.Count)
+            Assert.True(uds.ReadOnly)
+            Assert.Equal(5, uds.Rows(5)("Index"))
+            Assert.Equal("5, 4", uds.Rows(5)("Col3"))
+            Assert.Same(uds, Grid(f).DataSource)
+            ' Closing only hides the form.
+            f.Close()
+            Assert.False(f.IsDisposed)
+            Assert.False(f.Visible)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UltraDataSource2SortsEditsAddsAndDeletesItsRecords()
+        Dim f As New frmUltraDataSource2()
+        Try
+            f.Show()
+            Dim uds As Infragistics.Win.UltraWinDataSource.UltraDataSource = CType(Ctl(f, "UltraDataSource1"), Infragistics.Win.UltraWinDataSource.UltraDataSource)
+            Dim g As UltraGrid = Grid(f)
+            Dim records As ArrayList = CType(Ctl(f, "dataList"), ArrayList)
+            Assert.Equal(100000, uds.Rows.Count)
+            ' Sorting by Text (descending) sorts the records themselves.
+            Dim band As UltraGridBand = g.DisplayLayout.Bands(0)
+            band.SortedColumns.Add("Text", True, False)
+            Invoke(f, "UltraGrid1_AfterSortChange", g, New BandEventArgs() With {.Band = band})
+            For i As Integer = 1 To 200
+                Assert.True(String.CompareOrdinal(uds.Rows(i - 1)("Text").ToString(), uds.Rows(i)("Text").ToString()) >= 0)
+            Next
+            ' An edit goes into the record.
+            Dim textColumn As Infragistics.Win.UltraWinDataSource.UltraDataColumn = uds.Band.Columns("Text")
+            Invoke(f, "UltraDataSource1_CellDataUpdating", uds, New Infragistics.Win.UltraWinDataSource.CellDataUpdatingEventArgs() With {.Row = uds.Rows(3), .Column = textColumn, .NewValue = "EDITED"})
+            Assert.Equal("EDITED", uds.Rows(3)("Text"))
+            ' Adding appends a record at the end; deleting removes the row's record.
+            Dim adding As New Infragistics.Win.UltraWinDataSource.RowAddingEventArgs()
+            Invoke(f, "UltraDataSource1_RowAdding", uds, adding)
+            Assert.Equal(100000, adding.Index)
+            Assert.Equal(100001, records.Count)
+            Dim first As Object = records(0)
+            Invoke(f, "UltraDataSource1_RowDeleting", uds, New Infragistics.Win.UltraWinDataSource.RowDeletingEventArgs() With {.Row = uds.Rows(0)})
+            Assert.Equal(100000, records.Count)
+            Assert.NotSame(first, records(0))
+            ' The Text filter list offers four letter ranges.
+            Dim list As New Infragistics.Win.ValueList()
+            For Each text As String In New String() {"(All)", "(Custom)", "(Blanks)", "(NonBlanks)"}
+                list.ValueListItems.Add(text)
+            Next
+            Dim args As New BeforeRowFilterDropDownPopulateEventArgs() With {.Column = band.Columns("Text"), .ValueList = list}
+            Invoke(f, "UltraGrid1_BeforeRowFilterDropDownPopulate", g, args)
+            Assert.True(args.Handled)
+            Assert.Equal(New String() {"(All)", "A-F", "G-K", "L-P", "Q-Z"}, list.ValueListItems.Select(Function(item) item.DisplayText).ToArray())
+            Assert.Equal("^[G-K]", CType(list.ValueListItems(2).DataValue, FilterCondition).CompareValue)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' Draws a column header through the form's draw filter and counts the dark pixels it left.
+    Private Shared Function DrawHeader(ByVal filter As Infragistics.Win.IUIElementDrawFilter, ByVal g As UltraGrid, ByVal column As UltraGridColumn) As Integer
+        Using bmp As New Bitmap(400, 400)
+            Using gr As Graphics = Graphics.FromImage(bmp)
+                gr.Clear(Color.White)
+                Dim element As New HeaderUIElement(g.DisplayLayout.UIElement, column.Header)
+                element.Rect = New Rectangle(100, 100, 160, 160)
+                Dim params As New Infragistics.Win.UIElementDrawParams() With {.Graphics = gr, .Element = element, .DrawPhase = Infragistics.Win.DrawPhase.BeforeDrawImageBackground}
+                Assert.Equal(Infragistics.Win.DrawPhase.BeforeDrawImageBackground, filter.GetPhasesToFilter(params))
+                filter.DrawElement(Infragistics.Win.DrawPhase.BeforeDrawImageBackground, params)
+            End Using
+            Dim dark As Integer = 0
+            For x As Integer = 0 To 399
+                For y As Integer = 0 To 399
+                    If bmp.GetPixel(x, y).GetBrightness() < 0.5 Then dark += 1
+                Next
+            Next
+            Return dark
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub RotatedTextDrawsHeaderCaptionsInEachDirection()
+        Dim f As New frmRotatedText()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f, "gridRotatedHeaders")
+            Assert.Same(f, g.DrawFilter)
+            Assert.Equal(10, g.Rows.Count)
+            Dim band As UltraGridBand = g.DisplayLayout.Bands(0)
+            Assert.Equal(7, band.ColHeaderLines)
+            For Each opt As String In New String() {"optHorizontal", "optVertical", "optDiagonal1", "optDiagonal2"}
+                CType(Ctl(f, opt), RadioButton).Checked = True
+                Dim dark As Integer = DrawHeader(f, g, band.Columns("FirstName"))
+                ' Mono's libgdiplus draws no vertical (DirectionVertical) text.
+                If opt <> "optVertical" Then Assert.True(dark > 0, opt)
+            Next
+            ' Alpha blending puts the background picture behind the grid.
+            Dim check As CheckBox = CType(Ctl(f, "chkEnableAlphaBlending"), CheckBox)
+            check.Checked = True
+            Assert.Equal(Infragistics.Win.AlphaBlendMode.Standard, g.AlphaBlendMode)
+            Assert.NotNull(g.DisplayLayout.Appearance.ImageBackground)
+            check.Checked = False
+            Assert.Equal(Infragistics.Win.AlphaBlendMode.Disabled, g.AlphaBlendMode)
+            Assert.Null(g.DisplayLayout.Appearance.ImageBackground)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RowPropertiesControlsSetTheGridsRowSettings()
+        Dim f As New frmRowProperties()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f, "gridRowProperties")
+            Dim o As UltraGridOverride = g.DisplayLayout.Override
+            ' Load turned row selectors and expansion indicators on; each band 0 row has its preview text.
+            Assert.Equal(Infragistics.Win.DefaultableBoolean.True, o.RowSelectors)
+            Assert.Equal(Infragistics.Win.UltraWinGrid.ShowExpansionIndicator.CheckOnDisplay, o.ExpansionIndicator)
+            Assert.Equal("Preview", g.DisplayLayout.Bands(0).AutoPreviewField)
+            Assert.True(g.Rows.Count > 0)
+            Assert.Equal("Row Properties Auto Preview Description", g.Rows(0).Cells("Preview").Value)
+            Dim sizing As ComboBox = CType(Ctl(f, "cboRowSizing"), ComboBox)
+            sizing.SelectedIndex = sizing.Items.IndexOf(RowSizing.Free.ToString())
+            Assert.Equal(RowSizing.Free, o.RowSizing)
+            Dim connector As ComboBox = CType(Ctl(f, "cboRowConnectorStyle"), ComboBox)
+            connector.SelectedIndex = connector.Items.IndexOf(RowConnectorStyle.Solid.ToString())
+            Assert.Equal(RowConnectorStyle.Solid, g.DisplayLayout.RowConnectorStyle)
+            For Each pair As String() In New String()() {New String() {"trbRowSpacingBefore", "trbRowSpacingBefore_Scroll"}, New String() {"trbRowSpacingAfter", "trbRowSpacingAfter_Scroll"}, New String() {"trbDefaultRowHeight", "trbDefaultRowHeight_Scroll"}}
+                Dim bar As TrackBar = CType(Ctl(f, pair(0)), TrackBar)
+                bar.Value = 30
+                Invoke(f, pair(1), bar, EventArgs.Empty)
+            Next
+            Assert.Equal(30, o.RowSpacingBefore)
+            Assert.Equal(30, o.RowSpacingAfter)
+            Assert.Equal(30, o.DefaultRowHeight)
+            CType(Ctl(f, "chkAutoPreview"), CheckBox).Checked = True
+            Assert.True(g.DisplayLayout.Bands(0).AutoPreviewEnabled)
+            Assert.Equal(2, g.DisplayLayout.Bands(0).AutoPreviewMaxLines)
+            Dim alternate As CheckBox = CType(Ctl(f, "chkAlternateRowColor"), CheckBox)
+            alternate.Checked = True
+            Assert.Equal(Color.Cyan, o.RowAlternateAppearance.BackColor)
+            alternate.Checked = False
+            alternate.Checked = True
+            Assert.Equal(Color.DarkBlue, o.RowAlternateAppearance.ForeColor)
+            CType(Ctl(f, "chkRowSelectors"), CheckBox).Checked = False
+            Assert.Equal(Infragistics.Win.DefaultableBoolean.False, o.RowSelectors)
+            CType(Ctl(f, "chkExpansionIndicators"), CheckBox).Checked = False
+            Assert.Equal(Infragistics.Win.UltraWinGrid.ShowExpansionIndicator.Never, o.ExpansionIndicator)
+            CType(Ctl(f, "chkEnableAlphaBlending"), CheckBox).Checked = True
+            Assert.Equal(Infragistics.Win.AlphaBlendMode.Standard, g.AlphaBlendMode)
+            Assert.NotNull(g.DisplayLayout.Appearance.ImageBackground)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ExtendedMatchingFindsRowsByTypedLetters()
+        Dim f As New frmExtendedMatching()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f, "gridSearch")
+            Assert.NotNull(g)
+            Assert.NotNull(g.Rows)
+            Assert.Equal(5000, g.Rows.Count)
+            ' First letter: K moves to a traveler whose last name starts with K.
+            Invoke(f, "gridSearch_KeyDown", g, New KeyEventArgs(Keys.K))
+            Dim first As UltraGridRow = g.ActiveRow
+            Assert.StartsWith("K", first.Cells("LastName").Text)
+            Invoke(f, "gridSearch_KeyDown", g, New KeyEventArgs(Keys.K))
+            Assert.StartsWith("K", g.ActiveRow.Cells("LastName").Text)
+            ' Whole word: the letters gather until the timer fires, then the row is found.
+            CType(Ctl(f, "optMatchWord"), RadioButton).Checked = True
+            Invoke(f, "gridSearch_KeyDown", g, New KeyEventArgs(Keys.N))
+            Invoke(f, "gridSearch_KeyDown", g, New KeyEventArgs(Keys.O))
+            Dim timer As Timer = CType(Ctl(f, "Timer1"), Timer)
+            Assert.True(timer.Enabled)
+            Invoke(f, "Timer1_Tick", timer, EventArgs.Empty)
+            Assert.False(timer.Enabled)
+            Assert.Equal("Nolan", g.ActiveRow.Cells("LastName").Text)
+            Assert.True(g.ActiveRow.Selected)
+            ' Alpha blending on and off.
+            Dim check As CheckBox = CType(Ctl(f, "chkEnableAlphaBlending"), CheckBox)
+            check.Checked = True
+            Assert.Equal(Infragistics.Win.AlphaBlendMode.CopyWithAlpha, g.AlphaBlendMode)
+            check.Checked = False
+            Assert.Null(g.DisplayLayout.Appearance.ImageBackground)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UltraDropDownPickFillsTheNewDetailRow()
+        Dim f As New frmUltraDropDown()
+        Dim products As New UltraGrid()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f, "ultraGrid1")
+            Dim dropDown As UltraDropDown = CType(Ctl(f, "UltraDropDown1"), UltraDropDown)
+            Assert.Same(dropDown, g.DisplayLayout.Bands(2).Columns("ProductID").ValueList)
+            Assert.Equal("Sprocket", dropDown.GetText(2))
+            ' Load added a detail row under the first invoice and made it active.
+            Dim added As UltraGridRow = g.ActiveRow
+            Assert.Equal(2, added.Band.Index)
+            ' The drop-down's selected row (here a row over the same products) fills the detail.
+            products.BindingContext = f.BindingContext
+            products.DataSource = New InvoiceData("").Products
+            Invoke(f, "UltraDropDown1_RowSelected", dropDown, New RowSelectedEventArgs() With {.Row = products.Rows(2)})
+            Invoke(f, "ultraGrid1_AfterCellListCloseUp", g, New CellEventArgs(added.Cells("ProductID")))
+            Assert.Equal("SKU# SKU-1003", added.Cells("Description").Value)
+            Assert.Equal(1, added.Cells("Quantity").Value)
+            Assert.Equal(0.95D, added.Cells("Total").Value)
+            CType(Ctl(f, "chkEnableAlphaBlending"), CheckBox).Checked = True
+            Assert.Equal(Infragistics.Win.AlphaBlendMode.Enabled, g.AlphaBlendMode)
+        Finally
+            products.Dispose()
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub XsdToolTipsShowTheEnforcedSchemaOfAColumn()
+        Dim f As New frmXSD()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f, "ultraGrid1")
+            Assert.Equal(3, g.Rows.Count)
+            Assert.IsType(Of Infragistics.Win.EditorWithMask)(g.DisplayLayout.Bands(1).Columns("Price").Editor)
+            ' The mouse over the Price header makes the form its tool tip item.
+            Dim header As New HeaderUIElement(g.DisplayLayout.UIElement, g.DisplayLayout.Bands(1).Columns("Price").Header)
+            Dim text As New Infragistics.Win.TextUIElement(header, "Price")
+            Invoke(f, "ultraGrid1_MouseEnterElement", g, New Infragistics.Win.UIElementEventArgs(text))
+            Assert.Same(f, header.ToolTipItem)
+            Dim item As Infragistics.Win.IToolTipItem = f
+            ' No schema enforced yet: no tool tip text.
+            Assert.Equal("", item.GetToolTipInfo(Point.Empty, text, Nothing, New Infragistics.Win.ToolTipInfo()).ToolTipText)
+            CType(Ctl(f, "btnEnforceXsd"), Infragistics.Win.Misc.UltraButton).PerformClick()
+            Dim info As Infragistics.Win.ToolTipInfo = item.GetToolTipInfo(Point.Empty, text, Nothing, New Infragistics.Win.ToolTipInfo())
+            Assert.StartsWith("Price:", info.ToolTipText)
+            Assert.Contains("<xs:minInclusive value=""0.99"" />", info.ToolTipText)
+            Assert.Equal(9.0F, info.Font.Size)
+            CType(Ctl(f, "btnClearXsd"), Infragistics.Win.Misc.UltraButton).PerformClick()
+            Assert.Equal("", item.GetToolTipInfo(Point.Empty, text, Nothing, New Infragistics.Win.ToolTipInfo()).ToolTipText)
+            Invoke(f, "ultraGrid1_MouseLeaveElement", g, New Infragistics.Win.UIElementEventArgs(text))
+            Assert.Null(header.ToolTipItem)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PrintDemoSetsUpCardsGroupingAndThePrintJob()
+        Dim f As New frmPrintDemo()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f, "gridPrintDemo")
+            Dim band As UltraGridBand = g.DisplayLayout.Bands(0)
+            Assert.True(g.Rows.Count > 0)
+            ' Card view styles and the card area limits.
+            Dim cardStyle As ComboBox = CType(Ctl(f, "cboCardStyle"), ComboBox)
+            cardStyle.SelectedItem = Infragistics.Win.UltraWinGrid.CardStyle.Compressed
+            Assert.True(band.CardView)
+            Assert.Equal(Infragistics.Win.UltraWinGrid.CardStyle.Compressed, band.CardSettings.Style)
+            CType(Ctl(f, "txtMaxRows"), TextBox).Text = "3"
+            CType(Ctl(f, "txtMaxCols"), TextBox).Text = "4"
+            Assert.Equal(3, band.CardSettings.MaxCardAreaRows)
+            Assert.Equal(4, band.CardSettings.MaxCardAreaCols)
+            cardStyle.SelectedIndex = 0
+            Assert.False(band.CardView)
+            ' Group-by rows.
+            CType(Ctl(f, "checkBoxGroupByRow"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = True
+            Assert.Equal(ViewStyleBand.OutlookGroupBy, g.DisplayLayout.ViewStyleBand)
+            ' The print job: the grid's InitializePrint takes the page range, orientation and header.
+            CType(Ctl(f, "txtPageRangeStart"), TextBox).Text = "1"
+            CType(Ctl(f, "txtPageRangeEnd"), TextBox).Text = "2"
+            CType(Ctl(f, "txtFitWidthToPages"), TextBox).Text = "1"
+            CType(Ctl(f, "chkPageHeaderImage"), CheckBox).Checked = True
+            CType(Ctl(f, "chkPortrait"), CheckBox).Checked = True
+            Dim document As UltraGridPrintDocument = CType(Ctl(f, "UltraGridPrintDocument1"), UltraGridPrintDocument)
+            Dim args As New CancelablePrintEventArgs() With {.DefaultLogicalPageLayoutInfo = New LogicalPageLayoutInfo(), .PrintDocument = New System.Drawing.Printing.PrintDocument()}
+            Invoke(f, "gridPrintDemo_InitializePrint", g, args)
+            Assert.Equal(System.Drawing.Printing.PrintRange.SomePages, args.PrintDocument.PrinterSettings.PrintRange)
+            Assert.Equal(2, args.PrintDocument.PrinterSettings.ToPage)
+            Assert.Equal(1, args.DefaultLogicalPageLayoutInfo.FitWidthToPages)
+            Assert.NotNull(args.DefaultLogicalPageLayoutInfo.PageHeaderAppearance.ImageBackground)
+            ' The preview dialog takes the zoom and the window title.
+            CType(Ctl(f, "txtPreviewWindowTitle"), TextBox).Text = "Flights"
+            Dim preview As Infragistics.Win.Printing.UltraPrintPreviewDialog = CType(Ctl(f, "UltraPrintPreviewDialog1"), Infragistics.Win.Printing.UltraPrintPreviewDialog)
+            Invoke(f, "UltraPrintPreviewDialog1_Load", preview, EventArgs.Empty)
+            Assert.Equal(1.0, preview.PreviewSettings.Zoom, 3)
+            Assert.Equal("Flights", document.DocumentName)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LayoutsSwapAndResetTheTwoGridsLayouts()
+        Dim f As New frmLayouts()
+        Try
+            f.Show()
+            Dim one As UltraGrid = Grid(f, "gridOne")
+            Dim two As UltraGrid = Grid(f, "gridTwo")
+            Assert.Equal(RowConnectorStyle.Raised, one.DisplayLayout.RowConnectorStyle)
+            Assert.Equal(4, one.DisplayLayout.Override.CellPadding)
+            Assert.Equal(RowConnectorStyle.Default, two.DisplayLayout.RowConnectorStyle)
+            Assert.True(one.Rows(0).Expanded)
+            CType(Ctl(f, "cmdSwap"), Button).PerformClick()
+            Assert.Equal(RowConnectorStyle.Raised, two.DisplayLayout.RowConnectorStyle)
+            Assert.Equal(4, two.DisplayLayout.Override.CellPadding)
+            Assert.Equal(RowSizing.Fixed, two.DisplayLayout.Override.RowSizing)
+            Assert.Equal(RowConnectorStyle.Default, one.DisplayLayout.RowConnectorStyle)
+            Assert.Equal(0, one.DisplayLayout.Override.CellPadding)
+            CType(Ctl(f, "cmdReset"), Button).PerformClick()
+            Assert.Equal(RowConnectorStyle.Raised, one.DisplayLayout.RowConnectorStyle)
+            Assert.Equal(RowConnectorStyle.Default, two.DisplayLayout.RowConnectorStyle)
+            ' Closing only hides the form.
+            f.Close()
+            Assert.False(f.IsDisposed)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RotatedHeadersGroupsTheFlightColumnsAndTurnsTheHeaders()
+        Dim f As New frmRotatedHeaders()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f, "ultraGrid1")
+            Dim flights As UltraGridBand = g.DisplayLayout.Bands(1)
+            Assert.Equal(2, flights.LevelCount)
+            Assert.Equal(2, flights.Groups.Count)
+            Assert.Equal(3, flights.Groups(0).Columns.Count)
+            Assert.Equal(flights.Columns.Count - 3, flights.Groups(1).Columns.Count)
+            ' Vertical band headers; the angle box is off while vertical.
+            CType(Ctl(f, "cbBandVertical"), CheckBox).Checked = True
+            Assert.Same(Infragistics.Win.TextOrientationInfo.Vertical, g.DisplayLayout.Bands(0).Header.TextOrientation)
+            Assert.False(CType(Ctl(f, "nudBandAngle"), NumericUpDown).Enabled)
+            ' Angled column and group headers.
+            CType(Ctl(f, "nudColumnAngle"), NumericUpDown).Value = 45
+            Assert.Equal(45, g.DisplayLayout.Override.ColumnHeaderTextOrientation.Degrees)
+            CType(Ctl(f, "nudGroupAngle"), NumericUpDown).Value = 30
+            Assert.Equal(30, g.DisplayLayout.Override.GroupHeaderTextOrientation.Degrees)
+            CType(Ctl(f, "cbGroupVertical"), CheckBox).Checked = True
+            Assert.Equal(Infragistics.Win.TextFlowDirection.Vertical, g.DisplayLayout.Override.GroupHeaderTextOrientation.FlowDirection)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SpecialEffectsPulsesBlinksAndFadesIn()
+        Dim f As New frmSpecialEffects()
+        Dim timer As Timer = Nothing
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f, "gridSpecialEffects")
+            timer = CType(Ctl(f, "Timer1"), Timer)
+            Dim effect As ComboBox = CType(Ctl(f, "cboCellEffect"), ComboBox)
+            ' Pulsing: the first name cell gets active and its alpha level steps up and down on each tick.
+            effect.SelectedIndex = effect.Items.IndexOf("Pulsing")
+            Assert.True(timer.Enabled)
+            Dim cell As UltraGridCell = g.ActiveCell
+            Assert.Equal("FirstName", cell.Column.Key)
+            Assert.Equal(20, CInt(cell.Appearance.AlphaLevel))
+            Assert.Equal("Pulsing", effect.Text)
+            Assert.Same(cell, g.ActiveCell)
+            Invoke(f, "Timer1_Tick", timer, EventArgs.Empty)
+            Assert.Equal(40, CInt(cell.Appearance.AlphaLevel))
+            Invoke(f, "Timer1_Tick", timer, EventArgs.Empty)
+            Assert.Equal(20, CInt(cell.Appearance.AlphaLevel))
+            ' Blinking: every third tick switches the cell's text on or off.
+            effect.SelectedIndex = effect.Items.IndexOf("Blinking")
+            For i As Integer = 1 To 3
+                Invoke(f, "Timer1_Tick", timer, EventArgs.Empty)
+            Next
+            Assert.Equal(Infragistics.Win.Alpha.Opaque, cell.Appearance.ForegroundAlpha)
+            For i As Integer = 1 To 3
+                Invoke(f, "Timer1_Tick", timer, EventArgs.Empty)
+            Next
+            Assert.Equal(Infragistics.Win.Alpha.Transparent, cell.Appearance.ForegroundAlpha)
+            effect.SelectedIndex = effect.Items.IndexOf("None")
+            Assert.False(timer.Enabled)
+            ' Leaving the cell puts its alpha level back.
+            Invoke(f, "gridSpecialEffects_BeforeCellDeactivate", g, New System.ComponentModel.CancelEventArgs())
+            Assert.Equal(192, CInt(cell.Appearance.AlphaLevel))
+            ' Expanding a row fades its child rows in, ending at level 190.
+            CType(Ctl(f, "chkEnableExpand"), CheckBox).Checked = True
+            Dim row As UltraGridRow = g.Rows(0)
+            Invoke(f, "gridSpecialEffects_AfterRowExpanded", g, New RowEventArgs() With {.Row = row})
+            Assert.Equal(190, CInt(row.GetChild(ChildRow.First).Appearance.AlphaLevel))
+        Finally
+            If timer IsNot Nothing Then timer.Enabled = False
+            f.Dispose()
+        End Try
+    End Sub
+
+    Private Shared Function ListKeys(ByVal f As Form) As String()
+        Dim list As Infragistics.Win.UltraWinListView.UltraListView = CType(Ctl(f, "ultraListView1"), Infragistics.Win.UltraWinListView.UltraListView)
+        Dim keys As New List(Of String)
+        For i As Integer = 0 To list.Items.Count - 1
+            keys.Add(list.Items(i).Key)
+        Next
+        Return keys.ToArray()
+    End Function
+
+    <Fact>
+    Public Sub SiblingBandOrderMovesChildBandsAndListsTheirOrder()
+        Dim f As New frmSiblingBandOrder()
+        Try
+            ' ShowMe (the samples' own start) fills the list.
+            f.ShowMe(Nothing)
+            Dim g As UltraGrid = Grid(f, "ultraGrid1")
+            Assert.Equal(New String() {"Band 0", "Child Band 1", "Child Band 2", "Child Band 3"}, ListKeys(f))
+            CType(Ctl(f, "uneChild3"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = 1
+            CType(Ctl(f, "uneChild3"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = 0
+            CType(Ctl(f, "uneChild1"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = 2
+            Assert.Equal(2, g.DisplayLayout.Bands("Child Band 1").VisiblePosition)
+            Assert.Equal(New String() {"Band 0", "Child Band 3", "Child Band 2", "Child Band 1"}, ListKeys(f))
+            ' Reset puts every band back; the editors follow the bands.
+            CType(Ctl(f, "btnReset"), Infragistics.Win.Misc.UltraButton).PerformClick()
+            Assert.Equal(New String() {"Band 0", "Child Band 1", "Child Band 2", "Child Band 3"}, ListKeys(f))
+            Assert.Equal(0, CInt(CType(Ctl(f, "uneChild1"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FixedHeadersOptionsSetTheGridsFixedHeaderSettings()
+        Dim f As New frmFixedHeaders()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f)
+            Dim o As UltraGridOverride = g.DisplayLayout.Override
+            Assert.True(g.DisplayLayout.UseFixedHeaders)
+            Assert.True(g.DisplayLayout.Bands(2).Columns("ProductID").Header.Fixed)
+            Assert.Equal(Color.LightYellow, o.FixedHeaderAppearance.BackColor)
+            ' The indicator combo: None also keeps column swapping within groups.
+            Dim indicator As ComboBox = CType(Ctl(f, "comboBoxFixedHeaderIndicator"), ComboBox)
+            indicator.SelectedItem = FixedHeaderIndicator.None
+            Assert.Equal(FixedHeaderIndicator.None, o.FixedHeaderIndicator)
+            Assert.Equal(AllowColSwapping.WithinGroup, o.AllowColSwapping)
+            indicator.SelectedItem = FixedHeaderIndicator.Button
+            Assert.Equal(AllowColSwapping.Default, o.AllowColSwapping)
+            CType(Ctl(f, "comboBoxViewStyle"), ComboBox).SelectedItem = ViewStyleBand.Horizontal
+            Assert.Equal(ViewStyleBand.Horizontal, g.DisplayLayout.ViewStyleBand)
+            ' The separator color comes from the color picker.
+            CType(Ctl(f, "ultraColorPicker1"), Infragistics.Win.UltraWinEditors.UltraColorPicker).Color = Color.Red
+            Assert.Equal(Color.Red, o.FixedCellSeparatorColor)
+            ' Turning fixed headers off disables the band settings.
+            CType(Ctl(f, "chkFixedHeaders"), CheckBox).Checked = False
+            Assert.False(g.DisplayLayout.UseFixedHeaders)
+            Assert.False(CType(Ctl(f, "groupBoxFixedHeaderBandSettings"), Control).Enabled)
+            ' The appearance buttons open the picker on the fixed header appearance.
+            Invoke(f, "ButtonFixedHeaderAppearance_Click", f, EventArgs.Empty)
+            Dim picker As frmAppearancePicker = CType(Ctl(f, "appearancePickerForm"), frmAppearancePicker)
+            Try
+                Assert.True(picker.Visible)
+                Assert.Same(o.FixedHeaderAppearance, CType(Ctl(picker, "propertyGrid"), PropertyGrid).SelectedObject)
+            Finally
+                picker.Dispose()
+            End Try
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+End Class
