@@ -4,7 +4,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
-slns=(Samples/CS/*.sln Samples/VB/*.sln Samples/Showcase/*.sln stubs/Design/DesignExample/DesignExample.csproj tests/Tests.sln)
+slns=(Samples/CS/*.sln Samples/VB/*.sln Samples/Showcase/*.sln 297_InfragisticsGuidanceWinFormsFeat/src/FeatureBrowser.csproj stubs/Design/DesignExample/DesignExample.csproj tests/Tests.sln)
 for sln in "${slns[@]}"; do
   [ -f "$sln" ] || continue
   echo "== building $sln"
@@ -17,7 +17,7 @@ runner="$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
 mapfile -t assemblies < <(ls tests/bin/*/*.Tests.dll)
 rm -f tests/bin/results.xml
 status=0
-timeout 2400 xvfb-run -a mono "$runner" "${assemblies[@]}" -noshadow -parallel none -xml tests/bin/results.xml || status=$?
+timeout 2400 xvfb-run -a -s "-screen 0 1280x1024x24 -maxclients 1024" mono "$runner" "${assemblies[@]}" -noshadow -parallel none -xml tests/bin/results.xml || status=$?
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
 r = ET.parse('tests/bin/results.xml').getroot()

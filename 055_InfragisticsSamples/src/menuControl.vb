@@ -332,7 +332,7 @@ Partial Public Class MenuControl
     End Sub
 
     Private Sub LoadTree()
-        Dim Nodes As Infragistics.Win.UltraWinTree.UltraTreeNodeCollection = ultraTree1.Nodes
+        Dim Nodes As Infragistics.Win.UltraWinTree.TreeNodesCollection = ultraTree1.Nodes
 
         Dim fNode As Infragistics.Win.UltraWinTree.UltraTreeNode = Nodes.Add(My.Resources.WorldFlags)
 

@@ -4,7 +4,6 @@ namespace Infragistics.Samples
 
     using Infragistics.Extension;
     using Infragistics.Extension.Models;
-    using Infragistics.Extension.Utilities;
 
     using Infragistics.Samples.My.Resources;
     using Infragistics.Win.AppStyling;

@@ -39,7 +39,7 @@ Public Class SamplesForm
                 DataChart.SaveTo(dialog.FileName, selectedFormat)
                 ' This opens the saved file with whatever program Windows has set for its
                 ' extension.
-                Diagnostics.Process.Start(dialog.FileName)
+                System.Diagnostics.Process.Start(dialog.FileName)
             End If
         End Using
     End Sub

@@ -905,6 +905,7 @@ namespace Infragistics.Samples
 			this.IsMdiContainer = true;
 			this.Name = "MainForm";
 			this.Load += new System.EventHandler(this.Form1_Load);
+			this.Closing += new System.ComponentModel.CancelEventHandler(this.Form1_Closing);
 			this.MdiChildActivate += new System.EventHandler(this.Form1_MdiChildActivate);
 			this.PanelTop.ClientArea.ResumeLayout(false);
 			this.PanelTop.ClientArea.PerformLayout();

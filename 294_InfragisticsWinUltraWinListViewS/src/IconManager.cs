@@ -162,7 +162,7 @@ namespace Infragistics.Win.UltraWinListView.Samples
 
 		#region IDisposable Members
 
-		void IDisposable.Dispose()
+		public void Dispose()
 		{
 			for (int index = 0; index < iconCount; index ++)
 			{

@@ -700,7 +700,7 @@ namespace Infragistics.Win.UltraWinListView.Samples
 				{
 					// Cached Appearance objects are shared by every item with the same key, so
 					// changing one item's appearance changes all of them.
-					item.Appearance = cachedAppearances[lookupKey];
+					item.Appearance = (Appearance)cachedAppearances[lookupKey];
 					return;
 				}
 
@@ -1062,7 +1062,7 @@ namespace Infragistics.Win.UltraWinListView.Samples
 			ultraToolbarsManager1.EventManager.SetEnabled(
 				ToolbarEventIds.AfterNavigation, false);
 
-			unbFolders.EventManager.Disable(UltraWinNavigationBar.UltraNavigationBarEventIds.SelectedLocationChanged);
+			unbFolders.EventManager.Disable(Infragistics.Win.Misc.UltraWinNavigationBar.UltraNavigationBarEventIds.SelectedLocationChanged);
 			tvwFolders.EventManager.SetEnabled(TreeEventIds.AfterSelect, false);
 
 			try
@@ -1113,7 +1113,7 @@ namespace Infragistics.Win.UltraWinListView.Samples
 				ultraToolbarsManager1.EventManager.SetEnabled(
 					ToolbarEventIds.AfterNavigation, true);
 
-				unbFolders.EventManager.Enable(UltraWinNavigationBar.UltraNavigationBarEventIds.SelectedLocationChanged);
+				unbFolders.EventManager.Enable(Infragistics.Win.Misc.UltraWinNavigationBar.UltraNavigationBarEventIds.SelectedLocationChanged);
 				tvwFolders.EventManager.SetEnabled(TreeEventIds.AfterSelect, true);
 			}
 		}

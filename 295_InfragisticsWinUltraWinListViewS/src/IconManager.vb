@@ -28,6 +28,7 @@ Public Enum DriveType
     ' Summary:
     '     The type of drive cannot be determined.
     Unknown = 0
+    NoRootDirectory = 1
     '
     ' Summary:
     '     The drive has removable media; for example, a floppy drive, thumb drive, or

@@ -557,7 +557,7 @@ Public Class frmMain
 					' Keeps the first two characters, for example "C:\" becomes "C:". That
 					' value is the bar location key and the text in brackets after the drive
 					' type.
-					Dim maskedDrive As String = CStr(IIf((drive.Length >= 2), drive.Substring(0, 2), drive))
+					Dim maskedDrive As String = CStr(If((drive.Length >= 2), drive.Substring(0, 2), drive))
 
 					Dim driveText As String = String.Format("{0} ({1})", Me.FileSystemSupport.GetDisplayString(driveType), maskedDrive)
 

@@ -4,7 +4,7 @@ namespace LiveTileViewCS {
     using System.Windows.Forms;
     using Infragistics.Win.UltraWinLiveTileView;
     using System.Drawing;
-    using LiveTileViewCS.Properties;
+    using Resources = LiveTileViewCS.Properties.Resources;
     public partial class Form1 : Form {
         public void AllInitialLiveTileWide() {
             this.InitializeLiveTileViews(this._tileGroup, "Wide");

@@ -8,6 +8,7 @@ namespace LiveTileViewCS
 {
     public partial class Form1 : Form
     {
+#if OTHER_FORM_CODE // these two blocks are another version of the form's code, repeating Form1.cs's members; Form1.cs's copy is built
         //this variable value controls the tile size we are going to work with, going forwards in the code.
         private int NumberOfCountTiles = 0;
 
@@ -34,6 +35,7 @@ namespace LiveTileViewCS
         {
             this.InitializeComponent();
         }
+#endif
 
         /// <summary>
         /// Builds the controls. The single group added here becomes Groups[0], which every tile add
@@ -613,6 +615,7 @@ namespace LiveTileViewCS
             this.ResumeLayout(false);
         }
 
+#if OTHER_FORM_CODE
         private void Form1Load(object sender, EventArgs e)
         {
             // Setting this index raises SelectionChanged, which clears and refills the template
@@ -1172,5 +1175,6 @@ namespace LiveTileViewCS
             // we show "back to Tile View" button for going back to initial state
             this.btnBackToTileView.Visible = isExpanded;
         }
+#endif
     }
 }

@@ -126,8 +126,8 @@ Partial Public Class SamplesForm
             .RowSelectors = DefaultableBoolean.[False]
             .RowSpacingAfter = 10
             .SelectedAppearancesEnabled = DefaultableBoolean.[False]
-            .SelectTypeCell = SelectType.None
-            .SelectTypeRow = SelectType.Single
+            .SelectTypeCell = Infragistics.Win.UltraWinGrid.SelectType.None
+            .SelectTypeRow = Infragistics.Win.UltraWinGrid.SelectType.Single
         End With
 
         'Format rows to look like tiles

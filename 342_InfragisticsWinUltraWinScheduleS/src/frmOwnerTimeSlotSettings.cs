@@ -513,7 +513,7 @@ namespace Infragistics.Win.UltraWinSchedule.Samples
 			this._owner.SubObjectPropChanged += new SubObjectPropChangeEventHandler(this.OnOwnerSubObjectPropChanged);
 
 			// Create a tooltip.
-			this.toolTip = new ToolTip(components);
+			this.toolTip = new System.Windows.Forms.ToolTip(components);
 			this.toolTip.SetToolTip(this.mvmDates, Properties.Resources.Tooltips_MvmDates);
 			this.toolTip.SetToolTip(this.dayView, Properties.Resources.Tooltips_DayView);
 			this.toolTip.SetToolTip(this.cmdAdd, Properties.Resources.Tooltips_CmdAdd);

@@ -105,7 +105,7 @@ Public Class frmMain
                    Me.timeSlotSettingsForm = New frmOwnerTimeSlotSettings()
                End If
 
-               Me.timeSlotSettingsForm.ShowMe(slotOwner, slotDateTime.Value, Infragistics.Win.UltraWinSchedule.DialogMode.WorkingHours, Me.dayView)
+               Me.timeSlotSettingsForm.ShowMe(slotOwner, slotDateTime.Value, DialogMode.WorkingHours, Me.dayView)
            End If
        End Sub
 

@@ -10,6 +10,7 @@ using Infragistics.Win.UltraWinRadialMenu;
 using Infragistics.Win.UltraWinTabControl;
 using Infragistics.Win.UltraWinTabs;
 using RadialMenu.Properties;
+using RadialMenuDemo; // RemoveFocusRectangle (347_RadialMenuDemo's file, linked)
 
 namespace RadialMenu
 {

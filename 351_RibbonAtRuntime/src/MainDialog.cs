@@ -13,6 +13,8 @@ using System.Resources;
 using Infragistics.Win.UltraWinEditors;
 using Infragistics.Win.FormattedLinkLabel;
 using Ribbon_At_Runtime.Properties;
+// Infragistics.Win.Misc also holds a Resources class: the strings are this sample's own.
+using Resources = Ribbon_At_Runtime.Properties.Resources;
 using Infragistics.Win.AppStyling;
 using Infragistics.StyleLibrary;
 

@@ -5,7 +5,7 @@ namespace RibbonTabItemVisibility
     using System.Windows.Forms;
     using Infragistics.Win;
     using Infragistics.Win.UltraWinToolbars;
-    using global::RibbonTabItemVisibility.Resources.SamplesBrowser;
+    using global::RibbonTabItemVisibility.SamplesBrowserResources;
 
     public partial class RibbonTabItemVisibility : Form
     {

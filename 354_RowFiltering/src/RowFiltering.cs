@@ -8,6 +8,7 @@ using Infragistics.Win.Misc;
 using Infragistics.Win.UltraWinGrid;
 using Infragistics.Win.UltraWinEditors;
 using Columnchooser.Data;
+using Infragistics.Samples; // AppearancePicker (built in 055_InfragisticsSamples)
  
 using ValueList = Infragistics.Win.ValueList;
 using ValueListItem = Infragistics.Win.ValueListItem;

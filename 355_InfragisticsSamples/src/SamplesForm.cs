@@ -5,6 +5,8 @@ using Infragistics.Win.DataVisualization;
 using System.Drawing;
 using Infragistics.Win.Misc;
 using Infragistics.Win.UltraWinEditors;
+// Infragistics.Win.DataVisualization also has a Rectangle: the swatch is a System.Drawing one.
+using Rectangle = System.Drawing.Rectangle;
 
 namespace Infragistics.Samples
 {

@@ -42,7 +42,7 @@ Partial Public Class frm52MiscFeatures
 #Region "CellClickAction"
 
     Private Sub cmbEditAndSelectText_CellClickAction_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbEditAndSelectText_CellClickAction.ValueChanged
-        grid.DisplayLayout.Override.CellClickAction = CType([Enum].Parse(GetType(CellClickAction), Me.cmbEditAndSelectText_CellClickAction.Text), CellClickAction)
+        grid.DisplayLayout.Override.CellClickAction = CType([Enum].Parse(GetType(UltraWinGrid.CellClickAction), Me.cmbEditAndSelectText_CellClickAction.Text), UltraWinGrid.CellClickAction)
     End Sub
 
 #End Region 'CellClickAction

@@ -64,11 +64,11 @@ Namespace SamplesExplorer
                     ' The 'fname' column always shows its button, whereas the 'lname' column
                     ' only shows its button when the mouse is over the cell.
                     '
-                    Me.grid.DisplayLayout.Bands(0).Columns("fname").ButtonDisplayStyle = ButtonDisplayStyle.Always
+                    Me.grid.DisplayLayout.Bands(0).Columns("fname").ButtonDisplayStyle = UltraWinGrid.ButtonDisplayStyle.Always
                     ' EditButton keeps the cell editable alongside its button, unlike the plain
                     ' Button style used for fname.
                     Me.grid.DisplayLayout.Bands(0).Columns("lname").Style = ColumnStyle.EditButton
-                    Me.grid.DisplayLayout.Bands(0).Columns("lname").ButtonDisplayStyle = ButtonDisplayStyle.OnMouseEnter
+                    Me.grid.DisplayLayout.Bands(0).Columns("lname").ButtonDisplayStyle = UltraWinGrid.ButtonDisplayStyle.OnMouseEnter
 
                     ' Set the default styles
                     Me.grid.DisplayLayout.Override.ButtonStyle = [Enum].Parse(GetType(UIElementButtonStyle), Me.cmbButtonStyleProperty_Styles.Text)

@@ -383,6 +383,12 @@ Partial Public Class frmExcelStyleFiltering
 
         Public Sub New()
             _dataSet = New DataSet()
+            ' NWind.mdb can't be opened under Mono: the NWindProductsDataFile setting names a DataSet
+            ' file of its Products and Categories tables (beside the exe), read here instead.
+            Dim dataFile As String = System.Configuration.ConfigurationManager.AppSettings("NWindProductsDataFile")
+            If Not String.IsNullOrEmpty(dataFile) Then
+                _dataSet.ReadXml(System.IO.Path.Combine(System.IO.Path.GetDirectoryName(New Uri(GetType(NWindData).Assembly.CodeBase).LocalPath), dataFile))
+            End If
         End Sub 'New
 
         Private ReadOnly Property Connection() As OleDbConnection
@@ -441,6 +447,11 @@ Partial Public Class frmExcelStyleFiltering
                 If _categories Is Nothing Then
                     'Open the connection to the data source, get the data, 
                     'and populate Categories table in the data set.
+                    Dim categoriesTable As DataTable
+                    If _dataSet.Tables.Contains(ProductCategoriesTableName) Then
+                        ' Read from the data file in New.
+                        categoriesTable = _dataSet.Tables(ProductCategoriesTableName)
+                    Else
                     Dim conn As OleDbConnection = Connection
                     conn.Open()
 
@@ -451,13 +462,14 @@ Partial Public Class frmExcelStyleFiltering
                     'Now fill the DataSet with the data.
                     Dim sqlString As String = String.Format("SELECT * FROM {0}", ProductCategoriesTableName)
                     Dim adapter As OleDbDataAdapter = New OleDbDataAdapter(sqlString, conn)
-                    Dim categoriesTable As DataTable = New DataTable(ProductCategoriesTableName)
+                    categoriesTable = New DataTable(ProductCategoriesTableName)
                     adapter.Fill(categoriesTable)
 
                     'We don't need the connection anymore, so close it.
                     conn.Close()
 
                     'Now that we have the data, use it to populate the ValueList
+                    End If
                     _categories = New ValueList()
                     Dim row As DataRow
                     For Each row In categoriesTable.Rows

@@ -129,7 +129,8 @@ Public Class frmMain
             child.Close()
         Next
 
-        Application.Exit()
+        ' Mono's Application.Exit raises FormClosing on this form again, so it is called once.
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
     End Sub
     Private Sub ShowHomePage()
         Dim form As Form = New frmHome

@@ -119,6 +119,8 @@ Public Class frmRowEditTemplate
     End Sub
 
     Private Sub LoadEmployeeData()
+        ' Mono has no OleDb: with the EmployeesDataFile setting the table adapters read that data file.
+        If String.IsNullOrEmpty(System.Configuration.ConfigurationManager.AppSettings("EmployeesDataFile")) Then
         Dim Connection As New System.Data.OleDb.OleDbConnection()
         ' The path is prepended directly to NWind.Mdb, so it must end with a separator: "C:\Data\"
         ' gives "C:\Data\NWind.Mdb".
@@ -126,6 +128,7 @@ Public Class frmRowEditTemplate
 
         taEmployees.Connection = Connection
         Me.taOrders.Connection = Connection
+        End If
 
         ' Employees are filled before orders, so each order row can find its parent through the
         ' Employees_Orders relation.

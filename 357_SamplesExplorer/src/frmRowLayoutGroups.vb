@@ -71,12 +71,15 @@ Public Class frmRowLayoutGroups
     Private Sub InitializeForm()
         ' Fill opens and closes a closed connection itself, so this shared connection is not left
         ' open.
+        ' Mono has no OleDb: with the EmployeesDataFile setting the table adapters read that data file.
+        If String.IsNullOrEmpty(System.Configuration.ConfigurationManager.AppSettings("EmployeesDataFile")) Then
         Dim connect As New System.Data.OleDb.OleDbConnection
         ' {0} is joined directly to NWind.mdb, so AccessDBPath must end with a separator, e.g.
         ' "C:\Data\" gives "C:\Data\NWind.mdb".
         connect.ConnectionString = String.Format(ODC_CONNECTIONSTRING, clsSamplesPath.AccessDBPath)
         Me.employeesTableAdapter1.Connection = connect
         Me.ordersTableAdapter1.Connection = connect
+        End If
         Me.employeesTableAdapter1.Fill(Me.dsEmployees1.Employees)
         Me.ordersTableAdapter1.Fill(Me.dsEmployees1.Orders)
     End Sub

@@ -99,7 +99,7 @@ Public Class frmUIElements
             myAppearance = gridUIElements.DisplayLayout.Appearance
             ' Image.FromFile throws if the file is missing and keeps the file locked while the
             ' image lives.
-            myAppearance.ImageBackground = Image.FromFile(myPath + "\Backgrounds\nasa_saturn_montage.jpg")
+            myAppearance.ImageBackground = Image.FromFile(myPath + "/Backgrounds/nasa_saturn_montage.jpg")
             myAppearance.ImageBackgroundOrigin = ImageBackgroundOrigin.Container
             myAppearance.ImageBackgroundStyle = ImageBackgroundStyle.Stretched
             myAppearance = Nothing

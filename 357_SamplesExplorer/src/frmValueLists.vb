@@ -118,7 +118,7 @@ Public Class frmValueLists
             With Me.gridValueLists.DisplayLayout.Appearance
                 ' Origin Form lines up the tiled image with the form, not each cell, so it reads
                 ' as one continuous picture.
-                .ImageBackground = System.Drawing.Image.FromFile(FilePath & "\Backgrounds\nasa_saturn_montage.jpg")
+                .ImageBackground = System.Drawing.Image.FromFile(FilePath & "/Backgrounds/nasa_saturn_montage.jpg")
                 .ImageBackgroundOrigin = Infragistics.Win.ImageBackgroundOrigin.Form
                 .ImageBackgroundStyle = ImageBackgroundStyle.Tiled
             End With

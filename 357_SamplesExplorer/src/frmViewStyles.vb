@@ -299,7 +299,7 @@ Public Class frmViewStyles
                     ' The image is loaded only when the box is checked and a graphics path is
                     ' known; otherwise any image is cleared.
                     If chkBackground.Checked And slash.Length > 0 Then
-                        .ImageBackground = Image.FromFile(slash & "\Backgrounds\nasa_outer_montage_720.jpg")
+                        .ImageBackground = Image.FromFile(slash & "/Backgrounds/nasa_outer_montage_720.jpg")
                         .ImageBackgroundStyle = ImageBackgroundStyle.Tiled
                     Else
                         .ImageBackground = Nothing

@@ -10,7 +10,7 @@ Public Class Form1
     ''' The path starts from the executable file itself, so the first ".." only strips the exe name.
     ''' For C:\a\b\bin\Debug\App.exe the result is C:\a\Images\.
     ''' </summary>
-    Private ReadOnly _imagePath As String = Application.ExecutablePath + "\..\..\..\..\Images\"
+    Private ReadOnly _imagePath As String = Path.GetFullPath(Application.ExecutablePath + "/../../../../Images/")
 
     Private Const ImageSuffix As String = ".png"
 
@@ -89,8 +89,8 @@ Public Class Form1
             uAppearance.Image = New Bitmap(_imagePath & "Folder" & ImageSuffix)
         End If
 
-        ' Assume you want the C: drive.
-        Dim dirInfo As DirectoryInfo = New DirectoryInfo("C:\")
+        ' The root of the drive the program runs from (C: when it runs from C:).
+        Dim dirInfo As DirectoryInfo = New DirectoryInfo(Path.GetPathRoot(Application.ExecutablePath))
         Dim uItem As Infragistics.Win.UltraWinListView.UltraListViewItem
         Dim IconForFile As Icon
 

@@ -143,9 +143,9 @@ namespace TouchEnabledDockManager
                 appearance.Image = Infragistics.Extension.ResourceManager.GetImage("Folder.png");
             }
 
-            // We will get the DirectoryInfo and FileInfo for C:\ with the following 
-            // two statements of code.
-            DirectoryInfo dirInfo = new DirectoryInfo("C:\\");
+            // We will get the DirectoryInfo and FileInfo for the root of the drive the program
+            // runs from (C:\ when it runs from C:) with the following two statements of code.
+            DirectoryInfo dirInfo = new DirectoryInfo(Path.GetPathRoot(Application.ExecutablePath));
             // Directories are added before files, so folders come first in the list.
             DirectoryInfo[] dirs = dirInfo.GetDirectories();
 

@@ -115,8 +115,8 @@ namespace TouchEnabledListView
                 appearance1.Image = ResourceManager.GetImage("Folder.png");
             }
 
-            // Get the directories and files in the root of the C: drive.
-            DirectoryInfo rootInfo = new DirectoryInfo(@"C:\");
+            // Get the directories and files in the root of the drive the program runs from (C: when it runs from C:).
+            DirectoryInfo rootInfo = new DirectoryInfo(Path.GetPathRoot(Application.ExecutablePath));
             // An IO or access exception here propagates out of the Load handler, since nothing
             // catches it.
             DirectoryInfo[] dirInfoArray = rootInfo.GetDirectories();

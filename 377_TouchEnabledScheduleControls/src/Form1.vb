@@ -18,7 +18,7 @@ Public Class Form1
     ''' example, X\Proj\bin\Debug\App.exe resolves to X\Images\. The trailing backslash lets file
     ''' names be appended directly.
     ''' </summary>
-    Private ReadOnly _imagePath As String = Application.ExecutablePath & "\..\..\..\..\Images\"
+    Private ReadOnly _imagePath As String = IO.Path.GetFullPath(Application.ExecutablePath & "/../../../../Images/")
 
     Private Const ImageSuffix As String = ".png"
 #End Region

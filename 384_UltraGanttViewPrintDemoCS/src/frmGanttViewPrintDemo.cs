@@ -78,9 +78,9 @@ namespace UltraGanttViewPrintDemo_CS
 				// FinishStart keeps task112 from starting before task111 finishes. StartStart
 				// keeps task121 from starting before task112 starts. FinishFinish keeps task122
 				// from finishing before task123 finishes.
-				task112.Dependencies.Add(task111, TaskDependencyType.FinishStart);
-				task121.Dependencies.Add(task112, TaskDependencyType.StartStart);
-				task122.Dependencies.Add(task123, TaskDependencyType.FinishFinish);
+				task112.Dependencies.Add(task111, TaskDependencyType.FinishToStart);
+				task121.Dependencies.Add(task112, TaskDependencyType.StartToStart);
+				task122.Dependencies.Add(task123, TaskDependencyType.FinishToFinish);
 
 				task11.Resources.Add("Jon");
 				task111.Resources.Add("Jim");

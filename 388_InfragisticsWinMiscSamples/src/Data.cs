@@ -9,6 +9,7 @@ using System.IO;
 
 namespace Infragistics.Win.Misc.Samples
 {
+    using Resources = Infragistics.Win.Misc.Samples.Properties.Resources;
     #region enum: Gender
 
     /// <summary>

@@ -525,7 +525,7 @@ namespace UltraTree_DataBinding_CS
 
             XmlElement root = doc.DocumentElement;
             
-            this.treeAnimals.ViewStyle = ViewStyle.FreeForm;
+            this.treeAnimals.ViewStyle = Infragistics.Win.UltraWinTree.ViewStyle.FreeForm;
 
 			// Clears old nodes so a repeated load does not add the animals twice.
 			this.treeAnimals.Nodes.Clear();
@@ -572,7 +572,7 @@ namespace UltraTree_DataBinding_CS
 		
 		private void PopulateTreeWithPatientData()
 		{
-            this.treePatients.ViewStyle = ViewStyle.FreeForm;
+            this.treePatients.ViewStyle = Infragistics.Win.UltraWinTree.ViewStyle.FreeForm;
             // Only root-level nodes take the Patients column set from this level override. Address
             // and Stats children each set their own column set on the node.
             this.treePatients.NodeLevelOverrides[0].ColumnSet = this.treePatients.ColumnSettings.ColumnSets[ "Patients" ] as UltraTreeColumnSet;

@@ -13,9 +13,9 @@ namespace UltraTree_PerformAction_CS
 {
 	public partial class Form1 : System.Windows.Forms.Form
 	{
-        // Drive to load into the tree.
+        // Drive to load into the tree: C:\, or the folder the Drive setting names (App.config).
         //
-        private const string DriveLetter = @"C:\";
+        private static readonly string DriveLetter = System.Configuration.ConfigurationManager.AppSettings["Drive"] ?? @"C:\";
 
 		/// <summary>
 		/// Required designer variable.

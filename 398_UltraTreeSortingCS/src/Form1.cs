@@ -10,7 +10,8 @@ namespace UltraTree_Sorting_CS
     public partial class Form1 : Form
     {
         //Create a drill down of the root drive - modify this to select another drive.
-        const string DriveLetter = "C:\\";
+        // The root of the drive the program runs from (C:\ on Windows; / under Mono, which has no C:).
+        static readonly string DriveLetter = Path.GetPathRoot(Application.ExecutablePath);
 
         //Drill down 3 levels.
         const int DrillDownLevels = 3;

@@ -116,7 +116,8 @@ namespace WinGaugeSamplesExplorerCS
         {
             get
             {
-                // An empty or null DataPath is passed through unchanged.
+                // With no installed samples folder (no DataPath), the exe's folder is the working
+                // folder, as in the VB explorer.
                 string path = DataPath;
                 if (!String.IsNullOrEmpty(path))
                 {
@@ -126,7 +127,7 @@ namespace WinGaugeSamplesExplorerCS
                     path = System.IO.Path.Combine(path, @"Gauge\WinGaugeSamplesExplorerCS");
                 }
 
-                return path;
+                return String.IsNullOrEmpty(path) ? System.IO.Path.GetDirectoryName(Application.ExecutablePath) : path;
             }
         }
         #endregion //WorkingFolder

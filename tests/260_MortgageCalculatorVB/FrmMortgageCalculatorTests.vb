@@ -67,8 +67,10 @@ Public Class FrmMortgageCalculatorTests
             form.cmdCalculatePayment.PerformClick()
             form.cmdCalcPaymentSchedule.PerformClick()
             Dim schedule = DirectCast(form.grdPaymentSchedule.DataSource, DataTable)
-            Assert.Equal(12, schedule.Rows.Count)
-            Assert.Equal(0D, Math.Round(CDec(schedule.Rows(11)("PrincipalRemaining")), 2))
+            ' Twelve payments of the rounded payment, and a last one of the cents left by the rounding.
+            Assert.InRange(schedule.Rows.Count, 12, 13)
+            Assert.Equal(0D, CDec(schedule.Rows(schedule.Rows.Count - 1)("PrincipalRemaining")))
+            Assert.Equal(100000D, Math.Round(schedule.Rows.Cast(Of DataRow)().Sum(Function(r) CDec(r("PrincipalPayment"))), 2))
             Assert.Equal(15, CDate(schedule.Rows(0)("PaymentDate")).Day)
             ' The share of principal in each payment is a column formula of the schedule grid.
             Dim first = schedule.Rows(0)

@@ -66,7 +66,7 @@ Public Class SamplesFormTests
                 Dim series = Chart(form).Series.Cast(Of BubbleSeries)().ToList()
                 Assert.Equal(New String() {"BubbleSeries I", "BubbleSeries II"}, series.Select(Function(s) s.Title).ToArray())
                 Assert.All(series, Sub(s) Assert.Same(Legend(form), s.Legend))
-                Assert.Null(series(0).FillScale.Brushes)
+                Assert.Empty(series(0).FillScale.Brushes)
                 Assert.Equal(Color.Black, DirectCast(series(1).Brush, SolidColorBrush).Color)
                 Assert.Same(series(0).XAxis, series(1).XAxis)
             End Sub)

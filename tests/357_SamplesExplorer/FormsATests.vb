@@ -81,7 +81,7 @@ Public Class FormsATests
         Dim closer As New Timer() With {.Interval = 100}
         AddHandler closer.Tick, Sub(s, e)
                                     For Each open As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                                        texts.Add(String.Join(" ", open.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
+                                        texts.Add(open.Text & " " & String.Join(" ", open.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
                                         open.DialogResult = DialogResult.Cancel
                                         open.Close()
                                     Next
@@ -652,9 +652,9 @@ Public Class FormsATests
             Dim form As frmAddRow = OpenSample(Of frmAddRow)(explorer, "AddRow")
             Dim grid As UltraGrid = form.UltraGrid1
             form.ultraButtonExpandAll.PerformClick()
-            Assert.True(grid.Rows.All(Function(r) r.Expanded))
+            Assert.True(grid.Rows.Cast(Of UltraGridRow)().All(Function(r) r.Expanded))
             form.ultraButtonCollapseAll.PerformClick()
-            Assert.True(grid.Rows.All(Function(r) Not r.Expanded))
+            Assert.True(grid.Rows.Cast(Of UltraGridRow)().All(Function(r) Not r.Expanded))
             form.ultraCheckEditorCardView.Checked = True
             Assert.True(grid.DisplayLayout.Bands(0).CardView)
             Assert.False(form.ultraButtonCollapseAll.Enabled)
@@ -701,7 +701,7 @@ Public Class FormsATests
             Assert.True(row.Expanded)
             Assert.True(inner.Visible)
             Assert.Equal(3, inner.Rows.Count)
-            Assert.True(inner.Rows.All(Function(r) CInt(r.Cells("FlightID").Value) = 2))
+            Assert.True(inner.Rows.Cast(Of UltraGridRow)().All(Function(r) CInt(r.Cells("FlightID").Value) = 2))
             Assert.True(inner.Top > outer.Top)
             Assert.True(row.RowSpacingAfter > 0)
             row.Expanded = False
@@ -878,7 +878,7 @@ Public Class FormsATests
             Assert.Equal(HeaderCheckBoxSynchronization.RowsCollection, grid.DisplayLayout.Override.HeaderCheckBoxSynchronization)
             Field(Of Infragistics.Win.Misc.UltraButton)(form, "btnCheckAll").PerformClick()
             For Each row As UltraGridRow In grid.Rows
-                Assert.True(row.ChildBands(0).Rows.All(Function(c) CBool(c.Cells("Child Bool").Value)))
+                Assert.True(row.ChildBands(0).Rows.Cast(Of UltraGridRow)().All(Function(c) CBool(c.Cells("Child Bool").Value)))
             Next
         Finally
             explorer.Dispose()
@@ -1068,6 +1068,191 @@ Public Class FormsATests
             Assert.Equal(String.Format(Global.My.Resources.Resources.Frm53MiscFeatures_TooltipColumn, caption), grid.DisplayLayout.Bands(0).Columns(0).Header.ToolTipText)
             Assert.Equal(String.Format(Global.My.Resources.Resources.Frm53MiscFeatures_TooltipIndexRow, 2), grid.Rows(2).ToolTipText)
             Assert.False(form.grpBoxControlPanel.Visible)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Selects the tab of the main tab control that shows the page (raising SelectedTabChanged).</summary>
+    Private Shared Sub SelectTab51(ByVal form As frm51MiscFeatures, ByVal page As Infragistics.Win.UltraWinTabControl.UltraTabPageControl)
+        For Each tab As Infragistics.Win.UltraWinTabControl.UltraTab In form.ultraTabControl_Main.Tabs
+            If tab.TabPage Is page Then
+                ' The first tab is selected when the form opens: another tab first, so the change is raised.
+                If form.ultraTabControl_Main.SelectedTab Is tab Then form.ultraTabControl_Main.SelectedTab = form.ultraTabControl_Main.Tabs.Cast(Of Infragistics.Win.UltraWinTabControl.UltraTab)().First(Function(t) t IsNot tab)
+                form.ultraTabControl_Main.SelectedTab = tab
+            End If
+        Next
+    End Sub
+
+    ' frm51MiscFeatures: combo buttons: the spin buttons step through the states, the editor button clears, the drop-down button toggles, the check button colours.
+    <Fact>
+    Public Sub MiscFeatures51_ComboButtons()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frm51MiscFeatures = OpenSample(Of frm51MiscFeatures)(explorer, "MiscFeatures51")
+            SelectTab51(form, form.ultraTabPage_Main_ComboButtons)
+            Dim combo As UltraCombo = form.ultraComboCustomButtons
+            Assert.True(combo.Rows.Count > 40)
+            Dim upDown As Infragistics.Win.UltraWinEditors.EditorButtonBase = combo.ButtonsLeft.Cast(Of Infragistics.Win.UltraWinEditors.EditorButtonBase)().First(Function(b) b.Key = "MyUpDownSpinBtn")
+            Invoke(form, "UltraComboCustomButtons_EditorSpinButtonClick", combo, New Infragistics.Win.UltraWinEditors.SpinButtonClickEventArgs With {.Button = upDown, .ButtonType = Infragistics.Win.UltraWinEditors.SpinButtonItem.NextItem})
+            Assert.Same(combo.Rows(0), combo.SelectedRow)
+            Invoke(form, "UltraComboCustomButtons_EditorSpinButtonClick", combo, New Infragistics.Win.UltraWinEditors.SpinButtonClickEventArgs With {.Button = upDown, .ButtonType = Infragistics.Win.UltraWinEditors.SpinButtonItem.NextItem})
+            Assert.Same(combo.Rows(1), combo.SelectedRow)
+            Dim leftRight As Infragistics.Win.UltraWinEditors.EditorButtonBase = combo.ButtonsRight.Cast(Of Infragistics.Win.UltraWinEditors.EditorButtonBase)().First(Function(b) b.Key = "MyLeftRightSpinBtn")
+            Invoke(form, "UltraComboCustomButtons_EditorSpinButtonClick", combo, New Infragistics.Win.UltraWinEditors.SpinButtonClickEventArgs With {.Button = leftRight, .ButtonType = Infragistics.Win.UltraWinEditors.SpinButtonItem.Last})
+            Assert.Same(combo.Rows(combo.Rows.Count - 1), combo.SelectedRow)
+            Dim editorButton As Infragistics.Win.UltraWinEditors.EditorButtonBase = combo.ButtonsLeft.Cast(Of Infragistics.Win.UltraWinEditors.EditorButtonBase)().First(Function(b) b.Key = "MyEditorBtn")
+            Invoke(form, "UltraComboCustomButtons_EditorButtonClick", combo, New Infragistics.Win.UltraWinEditors.EditorButtonEventArgs With {.Button = editorButton})
+            Assert.Equal(DBNull.Value, combo.Value)
+            Dim dropDown As Infragistics.Win.UltraWinEditors.EditorButtonBase = combo.ButtonsLeft.Cast(Of Infragistics.Win.UltraWinEditors.EditorButtonBase)().First(Function(b) b.Key = "MyDropDownBtn")
+            Invoke(form, "UltraComboCustomButtons_BeforeEditorButtonDropDown", combo, New Infragistics.Win.UltraWinEditors.BeforeEditorButtonDropDownEventArgs With {.Button = dropDown})
+            Assert.True(combo.IsDroppedDown)
+            Invoke(form, "UltraComboCustomButtons_BeforeEditorButtonDropDown", combo, New Infragistics.Win.UltraWinEditors.BeforeEditorButtonDropDownEventArgs With {.Button = dropDown})
+            Assert.False(combo.IsDroppedDown)
+            Dim check As Infragistics.Win.UltraWinEditors.EditorButtonBase = combo.ButtonsLeft.Cast(Of Infragistics.Win.UltraWinEditors.EditorButtonBase)().First(Function(b) b.Key = "MyCheckBtn")
+            Invoke(form, "UltraComboCustomButtons_BeforeEditorButtonCheckStateChanged", combo, New Infragistics.Win.UltraWinEditors.BeforeCheckStateChangedEventArgs With {.Button = check, .NewCheckState = CheckState.Checked})
+            Assert.Equal(Color.Red, combo.Appearance.BackColor)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frm51MiscFeatures: limit to list: the box turns it on; the button tells whether the text is a list item.
+    <Fact>
+    Public Sub MiscFeatures51_LimitToList()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frm51MiscFeatures = OpenSample(Of frm51MiscFeatures)(explorer, "MiscFeatures51")
+            SelectTab51(form, form.ultraTabPage_Main_LimitToList)
+            form.ultraCheckEditorLimitToList_Enable.Checked = Not form.ultraCheckEditorLimitToList_Enable.Checked
+            Assert.Equal(form.ultraCheckEditorLimitToList_Enable.Checked, form.ultraComboLimitToList.LimitToList)
+            form.ultraComboLimitToList.Text = "Ohio"
+            Dim shown As List(Of String) = CloseDialogsWhile(Sub() form.ultraButtonLimitToList_Btn1.PerformClick())
+            Assert.Contains(shown, Function(t) t.StartsWith(Global.My.Resources.Resources.Frm51MiscFeatures_ValidInput))
+            form.ultraComboLimitToList.Text = "Atlantis"
+            shown = CloseDialogsWhile(Sub() form.ultraButtonLimitToList_Btn1.PerformClick())
+            Assert.Contains(shown, Function(t) t.StartsWith(Global.My.Resources.Resources.Frm51MiscFeatures_InvalidInput))
+            Invoke(form, "UltraComboLimitToList_ItemNotInList", form.ultraComboLimitToList, New Infragistics.Win.UltraWinEditors.ValidationErrorEventArgs())
+            Assert.Contains(Global.My.Resources.Resources.Frm51MiscFeatures_ItemNotInListFired, form.ultraTextEditorLimitToList_EventLog.Text)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frm51MiscFeatures: card compress events: the boxes stop expanding or collapsing cards.
+    <Fact>
+    Public Sub MiscFeatures51_CardCompressEvents()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frm51MiscFeatures = OpenSample(Of frm51MiscFeatures)(explorer, "MiscFeatures51")
+            SelectTab51(form, form.ultraTabPage_Main_CardCompressEvents)
+            Dim grid As UltraGrid = form.ultraGridCardCompressedStateChange
+            Assert.True(grid.DisplayLayout.Bands(0).CardView)
+            Dim row As UltraGridRow = grid.Rows(0)
+            form.ultraCheckEditorCardCompressedStateChange_PreventCollapsing.Checked = True
+            row.IsCardCompressed = True
+            Assert.False(row.IsCardCompressed)
+            form.ultraCheckEditorCardCompressedStateChange_PreventCollapsing.Checked = False
+            row.IsCardCompressed = True
+            Assert.True(row.IsCardCompressed)
+            form.ultraCheckEditorCardCompressedStateChange_PreventExpanding.Checked = True
+            row.IsCardCompressed = False
+            Assert.True(row.IsCardCompressed)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frm51MiscFeatures: the card view band option set, the column sizing area combo and the row selector header style combo and appearance.
+    <Fact>
+    Public Sub MiscFeatures51_CardBandSizingAreaAndRowSelectorHeader()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frm51MiscFeatures = OpenSample(Of frm51MiscFeatures)(explorer, "MiscFeatures51")
+            SelectTab51(form, form.ultraTabPage_Main_CardViewVertScrollbar)
+            Assert.True(form.ultraGridCardVertScrollbar.DisplayLayout.Bands(0).CardView)
+            SelectTab51(form, form.ultraTabPage_Main_CellColSizing)
+            Assert.Equal(ColumnSizingArea.EntireColumn, form.ultraGridColumnSizingArea.DisplayLayout.Override.ColumnSizingArea)
+            form.ultraComboEditorColumnSizingArea.Value = ColumnSizingArea.HeadersOnly
+            Assert.Equal(ColumnSizingArea.HeadersOnly, form.ultraGridColumnSizingArea.DisplayLayout.Override.ColumnSizingArea)
+            SelectTab51(form, form.ultraTabPage_Main_RowSelectorHeader)
+            Dim o As UltraGridOverride = form.ultraGridRowSelectorHeaderStyle.DisplayLayout.Override
+            Assert.Equal(RowSelectorHeaderStyle.SeparateElement, o.RowSelectorHeaderStyle)
+            form.ultraComboEditorRowSelectorHeaderStyle.Value = RowSelectorHeaderStyle.ColumnChooserButton
+            Assert.Equal(RowSelectorHeaderStyle.ColumnChooserButton, o.RowSelectorHeaderStyle)
+            form.ultraButtonRowSelectorHeaderAppearance.PerformClick()
+            Assert.Same(o.RowSelectorHeaderAppearance, OpenPicker().propertyGrid.SelectedObject)
+        Finally
+            ClosePickers()
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frm51MiscFeatures: sorting in the combo and drop-down: the boxes set auto fit, sorting, filtering and column sizing of both.
+    <Fact>
+    Public Sub MiscFeatures51_SortInCombo()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frm51MiscFeatures = OpenSample(Of frm51MiscFeatures)(explorer, "MiscFeatures51")
+            SelectTab51(form, form.ultraTabPage_Main_ComboSorting)
+            Assert.Equal(5, form.ultraGridSortInUC.Rows.Count)
+            Assert.Same(form.ultraDropDownSortInUC, form.ultraGridSortInUC.DisplayLayout.Bands(0).Columns("StateCode").ValueList)
+            form.ultraCheckEditorSortInUC_AutoFit.Checked = True
+            Assert.Equal(AutoFitStyle.ResizeAllColumns, form.ultraComboSortInUC.DisplayLayout.AutoFitStyle)
+            form.ultraCheckEditorSortInUC_EnableSorting.Checked = True
+            Assert.Equal(HeaderClickAction.SortMulti, form.ultraDropDownSortInUC.DisplayLayout.Override.HeaderClickAction)
+            form.ultraCheckEditorSortInUC_EnableFiltering.Checked = True
+            Assert.Equal(Infragistics.Win.DefaultableBoolean.True, form.ultraComboSortInUC.DisplayLayout.Override.AllowRowFiltering)
+            form.ultraCheckEditorSortInUC_EnableColResizing.Checked = False
+            Assert.Equal(AllowColSizing.None, form.ultraDropDownSortInUC.DisplayLayout.Override.AllowColSizing)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frm51MiscFeatures: synchronous sorting: the mode picked in the combo goes to the sort and filter events; the filter list gets ten ranges.
+    <Fact>
+    Public Sub MiscFeatures51_SynchronousSorting()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frm51MiscFeatures = OpenSample(Of frm51MiscFeatures)(explorer, "MiscFeatures51")
+            SelectTab51(form, form.ultraTabPage_Main_SyncSort)
+            Assert.Equal(100000, form.ultraGridSyncrhonousSorting.Rows.Count)
+            form.ultraComboEditorSyncrhonousSorting_ProcessMode.Value = ProcessMode.Lazy
+            Dim sortArgs As New BeforeSortChangeEventArgs()
+            Invoke(form, "UltraGridSyncrhonousSorting_BeforeSortChange", form.ultraGridSyncrhonousSorting, sortArgs)
+            Assert.Equal(ProcessMode.Lazy, sortArgs.ProcessMode)
+            Dim column As UltraGridColumn = form.ultraGridSyncrhonousSorting.DisplayLayout.Bands(0).Columns("Column 1")
+            Dim populate As New BeforeRowFilterDropDownPopulateEventArgs With {.Column = column, .ValueList = New Infragistics.Win.ValueList()}
+            Invoke(form, "UltraGridSyncrhonousSorting_BeforeRowFilterDropDownPopulate", form.ultraGridSyncrhonousSorting, populate)
+            Assert.True(populate.Handled)
+            Assert.Equal(10, populate.ValueList.ValueListItems.Count)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frm51MiscFeatures: the print button shows the print preview of the grid's document (closed here; a thread closes it, since the
+    ' preview's printing runs its own loop).
+    <Fact>
+    Public Sub MiscFeatures51_PrintPreview()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frm51MiscFeatures = OpenSample(Of frm51MiscFeatures)(explorer, "MiscFeatures51")
+            SelectTab51(form, form.ultraTabPage_Main_PrintDocument)
+            Dim seen As New List(Of String)
+            Dim closeModals As Action = Sub()
+                                            For Each open As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                                seen.Add(open.GetType().Name)
+                                                open.Close()
+                                            Next
+                                        End Sub
+            Using closer As New System.Threading.Timer(Sub(state) form.BeginInvoke(closeModals), Nothing, 1000, 500)
+                Invoke(form, "UltraButton_ShowPrintDialog_Click", form.ultraButton_ShowPrintDialog, EventArgs.Empty)
+            End Using
+            Assert.Contains("UltraPrintPreviewDialog", seen)
+            Assert.Same(form.ultraGridPrintGrid, form.ultraGridPrintDocument1.Grid)
+            Assert.Same(form.ultraGridPrintDocument1, form.ultraPrintPreviewDialog1.Document)
         Finally
             explorer.Dispose()
         End Try

@@ -1,4 +1,5 @@
 Imports System.Collections.Generic
+Imports System.Data
 Imports System.Drawing
 Imports System.IO
 Imports System.Windows.Forms
@@ -73,6 +74,16 @@ Public Class FormsBTests
     <InlineData("SpecialEffects", GetType(frmSpecialEffects))>
     <InlineData("SiblingBandOrder", GetType(frmSiblingBandOrder))>
     <InlineData("FixedHeaders", GetType(frmFixedHeaders))>
+    <InlineData("ViewStyles", GetType(frmViewStyles))>
+    <InlineData("MergedCells", GetType(frmMergedCells))>
+    <InlineData("FixedRows", GetType(frmFixedRows))>
+    <InlineData("ExcelStyleFiltering", GetType(frmExcelStyleFiltering))>
+    <InlineData("FilterRow", GetType(frmFilterRow))>
+    <InlineData("UIElements", GetType(frmUIElements))>
+    <InlineData("Filters", GetType(frmFilters))>
+    <InlineData("Summaries52", GetType(frmSummaries52))>
+    <InlineData("TextSearch", GetType(frmTextSearch))>
+    <InlineData("RowLayoutGroups", GetType(frmRowLayoutGroups))>
     Public Sub SampleOpensFromTheExplorer(ByVal key As String, ByVal formType As Type)
         Dim explorer As frmMain = NewExplorer()
         Try
@@ -666,6 +677,447 @@ Public Class FormsBTests
             Finally
                 picker.Dispose()
             End Try
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ViewStylesOptionsSwitchTheGridsViewAndLooks()
+        Dim f As New frmViewStyles()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f)
+            Dim dl As UltraGridLayout = g.DisplayLayout
+            ' Each shuttle row counts its flights.
+            Assert.True(g.Rows.Count > 0)
+            Assert.Equal(g.Rows(0).ChildBands(0).Rows.Count, g.Rows(0).Cells("Num_Of_Flights").Value)
+            Assert.Equal(Infragistics.Win.UltraWinGrid.ViewStyle.SingleBand, dl.ViewStyle)
+            Assert.Equal(ViewStyleBand.OutlookGroupBy, dl.ViewStyleBand)
+            ' Multi-band and horizontal: some columns are hidden, the card view boxes are on.
+            CType(Ctl(f, "optMultiBand"), RadioButton).Checked = True
+            CType(Ctl(f, "optHorizontal"), RadioButton).Checked = True
+            Assert.Equal(Infragistics.Win.UltraWinGrid.ViewStyle.MultiBand, dl.ViewStyle)
+            Assert.Equal(ViewStyleBand.Horizontal, dl.ViewStyleBand)
+            Assert.True(dl.Bands(1).Columns(0).Hidden)
+            Assert.True(CType(Ctl(f, "chkBand1CardView"), CheckBox).Enabled)
+            ' Settings: spacing, borders, colors, background, alpha.
+            CType(Ctl(f, "chkSpacing"), CheckBox).Checked = True
+            Assert.Equal(10, dl.Override.CellSpacing)
+            Assert.Equal(20, dl.InterBandSpacing)
+            CType(Ctl(f, "chkBorders"), CheckBox).Checked = True
+            Assert.Equal(Infragistics.Win.UIElementBorderStyle.Inset, dl.Override.BorderStyleCell)
+            CType(Ctl(f, "chkColors"), CheckBox).Checked = True
+            Dim color1 As Button = CType(Ctl(f, "btnColor1"), Button)
+            Assert.True(color1.Enabled)
+            color1.PerformClick()
+            Assert.Equal(Color.LightBlue, dl.Appearance.BackColor)
+            CType(Ctl(f, "chkBackground"), CheckBox).Checked = True
+            Assert.NotNull(dl.Appearance.ImageBackground)
+            CType(Ctl(f, "chkAlphaBlend"), CheckBox).Checked = True
+            Assert.Equal(128, CInt(dl.Override.RowAppearance.AlphaLevel))
+            ' Compact group-by box groups by the first columns.
+            CType(Ctl(f, "chkGroupByBoxCompactStyle"), CheckBox).Checked = True
+            Assert.Equal(GroupByBoxStyle.Compact, dl.GroupByBox.Style)
+            Assert.True(dl.Bands(0).SortedColumns.Contains(dl.Bands(0).Columns(0)))
+            CType(Ctl(f, "chkMergedCells"), CheckBox).Checked = True
+            Assert.Equal(MergedCellStyle.Always, dl.Override.MergedCellStyle)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MergedCellsCombosSetTheOverrideAndColumnMergeSettings()
+        Dim f As New frmMergedCells()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f)
+            Dim band As UltraGridBand = g.DisplayLayout.Bands(0)
+            Assert.True(g.Rows.Count > 0)
+            Assert.Equal("Country", band.SortedColumns(0).Key)
+            CType(Ctl(f, "ultraComboEditorOverrideMergedCellStyle"), Infragistics.Win.UltraWinEditors.UltraComboEditor).Value = MergedCellStyle.OnlyWhenSorted
+            Assert.Equal(MergedCellStyle.OnlyWhenSorted, g.DisplayLayout.Override.MergedCellStyle)
+            CType(Ctl(f, "ultraComboEditorOverrideMergedCellContentArea"), Infragistics.Win.UltraWinEditors.UltraComboEditor).Value = MergedCellContentArea.VirtualRect
+            Assert.Equal(MergedCellContentArea.VirtualRect, g.DisplayLayout.Override.MergedCellContentArea)
+            ' Pick the City column, then set its own merge settings.
+            Dim columns As Infragistics.Win.UltraWinEditors.UltraComboEditor = CType(Ctl(f, "ultraComboEditorColumn"), Infragistics.Win.UltraWinEditors.UltraComboEditor)
+            columns.Value = band.Columns("City")
+            Assert.True(CType(Ctl(f, "ultraComboEditorColumnMergedCellStyle"), Control).Enabled)
+            CType(Ctl(f, "ultraComboEditorColumnMergedCellStyle"), Infragistics.Win.UltraWinEditors.UltraComboEditor).Value = MergedCellStyle.Always
+            CType(Ctl(f, "ultraComboEditorColumnMergedCellEvaluationType"), Infragistics.Win.UltraWinEditors.UltraComboEditor).Value = MergedCellEvaluationType.MergeSameText
+            Assert.Equal(MergedCellStyle.Always, band.Columns("City").MergedCellStyle)
+            Assert.Equal(MergedCellEvaluationType.MergeSameText, band.Columns("City").MergedCellEvaluationType)
+            Assert.Equal(MergedCellStyle.Default, band.Columns("Country").MergedCellStyle)
+            ' The column's appearance button opens the picker on that column's merged cell appearance.
+            Invoke(f, "UltraButtonColumnMergedCellAppearance_Click", f, EventArgs.Empty)
+            Dim picker As frmAppearancePicker = CType(Ctl(f, "appearancePickerForm"), frmAppearancePicker)
+            Try
+                Assert.Same(band.Columns("City").MergedCellAppearance, CType(Ctl(picker, "propertyGrid"), PropertyGrid).SelectedObject)
+            Finally
+                picker.Dispose()
+            End Try
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FixedRowsEditorsSetTheFixedRowSettings()
+        Dim f As New frmFixedRows()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f)
+            Dim o As UltraGridOverride = g.DisplayLayout.Override
+            ' The first two customers start fixed, four at most.
+            Assert.Equal(2, g.Rows.FixedRows.Count)
+            Assert.Same(g.Rows(1), g.Rows.FixedRows(1))
+            Assert.Equal(4, o.FixedRowsLimit)
+            Assert.Equal(4, CInt(CType(Ctl(f, "ultraNumericEditorFixedRowsLimit"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value))
+            CType(Ctl(f, "ultraComboEditorOverrideFixedRowStyle"), Infragistics.Win.UltraWinEditors.UltraComboEditor).Value = FixedRowStyle.Bottom
+            Assert.Equal(FixedRowStyle.Bottom, o.FixedRowStyle)
+            CType(Ctl(f, "ultraComboEditorOverrideFixedRowSortOrder"), Infragistics.Win.UltraWinEditors.UltraComboEditor).Value = FixedRowSortOrder.Sorted
+            Assert.Equal(FixedRowSortOrder.Sorted, o.FixedRowSortOrder)
+            CType(Ctl(f, "ultraNumericEditorFixedRowsLimit"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = 6
+            Assert.Equal(6, o.FixedRowsLimit)
+            CType(Ctl(f, "ultraNumericEditorSeparatorHeight"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = 9
+            Assert.Equal(9, o.SpecialRowSeparatorHeight)
+            CType(Ctl(f, "ultraCheckEditorSeparator"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = False
+            Assert.Equal(SpecialRowSeparator.None, o.SpecialRowSeparator)
+            CType(Ctl(f, "ultraCheckEditorSingleBand"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = False
+            Assert.Equal(Infragistics.Win.UltraWinGrid.ViewStyle.MultiBand, g.DisplayLayout.ViewStyle)
+            ' The fixed row appearance button opens the picker on it.
+            Invoke(f, "UltraButtonOverrideFixedRowAppearance_Click", f, EventArgs.Empty)
+            Dim picker As frmAppearancePicker = CType(Ctl(f, "appearancePickerForm"), frmAppearancePicker)
+            Try
+                Assert.Same(o.FixedRowAppearance, CType(Ctl(picker, "propertyGrid"), PropertyGrid).SelectedObject)
+            Finally
+                picker.Dispose()
+            End Try
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ExcelStyleFilteringMenusOfferTheSamplesOwnFilters()
+        Dim f As New frmExcelStyleFiltering()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f, "ultraGrid")
+            Dim band As UltraGridBand = g.DisplayLayout.Bands(0)
+            Assert.Equal(26, g.Rows.Count)
+            Assert.True(band.Columns("SupplierID").Hidden)
+            Assert.Equal(8, band.Columns("CategoryID").ValueList.ItemCount)
+            Dim provider As Infragistics.Win.SupportDialogs.FilterUIProvider.UltraGridFilterUIProvider = CType(g.DisplayLayout.Override.FilterUIProvider, Infragistics.Win.SupportDialogs.FilterUIProvider.UltraGridFilterUIProvider)
+            ' The unit price menu: show all, most and least expensive.
+            Dim priceFilter As ColumnFilter = band.ColumnFilters("UnitPrice")
+            Dim menu As New List(Of Infragistics.Win.SupportDialogs.FilterUIProvider.FilterTool) From {New Infragistics.Win.SupportDialogs.FilterUIProvider.FilterButtonTool("Number Filters")}
+            Invoke(f, "filterUIProvider_AfterMenuPopulate", provider, New Infragistics.Win.SupportDialogs.FilterUIProvider.AfterMenuPopulateEventArgs() With {.ColumnFilter = priceFilter, .MenuItems = menu})
+            Assert.Equal(New String() {"ShowAll", "MostExpensive", "LeastExpensive"}, menu.Select(Function(t) t.Id).ToArray())
+            Invoke(f, "filterUIProvider_ButtonToolClick", provider, New Infragistics.Win.SupportDialogs.FilterUIProvider.ButtonToolClickEventArgs() With {.Tool = menu(1)})
+            Assert.Equal(1, priceFilter.FilterConditions.Count)
+            Assert.Equal(FilterComparisionOperator.GreaterThanOrEqualTo, priceFilter.FilterConditions(0).ComparisionOperator)
+            Assert.Equal(75D, priceFilter.FilterConditions(0).CompareValue)
+            ' The stock menu: a surplus filter of the sample's own condition.
+            Dim stockFilter As ColumnFilter = band.ColumnFilters("UnitsInStock")
+            menu = New List(Of Infragistics.Win.SupportDialogs.FilterUIProvider.FilterTool)()
+            Invoke(f, "filterUIProvider_AfterMenuPopulate", provider, New Infragistics.Win.SupportDialogs.FilterUIProvider.AfterMenuPopulateEventArgs() With {.ColumnFilter = stockFilter, .MenuItems = menu})
+            Assert.Equal(New String() {"ShowAll", "Surplus", "Normal", "Low", "OutOfStock"}, menu.Select(Function(t) t.Id).ToArray())
+            Invoke(f, "filterUIProvider_ButtonToolClick", provider, New Infragistics.Win.SupportDialogs.FilterUIProvider.ButtonToolClickEventArgs() With {.Tool = menu(4)})
+            ' A new choice clears the other filters first.
+            Assert.Equal(0, priceFilter.FilterConditions.Count)
+            Dim outOfStock As FilterCondition = stockFilter.FilterConditions(0)
+            Assert.IsType(Of InventoryFilterCondition)(outOfStock)
+            Dim matching As Integer = 0
+            For Each row As UltraGridRow In g.Rows
+                If outOfStock.MeetsCriteria(row) Then
+                    matching += 1
+                    Assert.Equal(CShort(0), row.Cells("UnitsInStock").Value)
+                End If
+            Next
+            Assert.Equal(3, matching)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' Inventory levels: the stock against the reorder level (more than 3 times is a surplus).
+    <Theory>
+    <InlineData(InventoryFilterCondition.InventoryLevel.High, 39, 10, True)>
+    <InlineData(InventoryFilterCondition.InventoryLevel.High, 20, 10, False)>
+    <InlineData(InventoryFilterCondition.InventoryLevel.Normal, 20, 10, True)>
+    <InlineData(InventoryFilterCondition.InventoryLevel.Normal, 53, 0, True)>
+    <InlineData(InventoryFilterCondition.InventoryLevel.Low, 3, 5, True)>
+    <InlineData(InventoryFilterCondition.InventoryLevel.Low, 3, 0, False)>
+    <InlineData(InventoryFilterCondition.InventoryLevel.OutOfStock, 0, 0, True)>
+    Public Sub InventoryFilterConditionComparesStockWithReorderLevel(ByVal level As InventoryFilterCondition.InventoryLevel, ByVal stock As Short, ByVal reorder As Short, ByVal expected As Boolean)
+        Dim table As New DataTable()
+        table.Columns.Add("UnitsInStock", GetType(Short))
+        table.Columns.Add("ReorderLevel", GetType(Short))
+        table.Rows.Add(stock, reorder)
+        Dim g As New UltraGrid()
+        Try
+            g.BindingContext = New BindingContext()
+            g.DataSource = table
+            Assert.Equal(expected, New InventoryFilterCondition(table, level).MeetsCriteria(g.Rows(0)))
+        Finally
+            g.Dispose()
+        End Try
+    End Sub
+
+    ' The Word export forms create the grid's Word writer, whose licence check stays in force
+    ' (the form stops with a LicenseException); their tests begin behind it, with the data.
+    <Fact>
+    Public Sub DataHelperReadsTheProductTablesOfTheDataFile()
+        Dim helper As New DataHelper("NWind.mdb")
+        Dim products As DataTable = helper.GetTable("Products")
+        Assert.Equal("Products", products.TableName)
+        Assert.Equal(26, products.Rows.Count)
+        Assert.Equal(10, products.Columns.Count)
+        Dim categories As DataTable = helper.GetTable("Categories")
+        Assert.Equal(8, categories.Rows.Count)
+        Assert.Equal(GetType(Byte()), categories.Columns(3).DataType)
+        ' Each call gives a table of its own, so two can go into one DataSet.
+        Dim ds As New DataSet()
+        ds.Tables.Add(products)
+        ds.Tables.Add(categories)
+        Assert.Equal(2, ds.Tables.Count)
+    End Sub
+
+    Private Shared Function Combo(ByVal f As Form, ByVal name As String) As Infragistics.Win.UltraWinEditors.UltraComboEditor
+        Return CType(Ctl(f, name), Infragistics.Win.UltraWinEditors.UltraComboEditor)
+    End Function
+
+    <Fact>
+    Public Sub FilterRowEditorsSetTheFilterRowSettings()
+        Dim f As New frmFilterRow()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f)
+            Dim o As UltraGridOverride = g.DisplayLayout.Override
+            Assert.True(g.Rows.Count > 0)
+            Assert.Equal(FilterUIType.FilterRow, o.FilterUIType)
+            Assert.Equal(FilterEvaluationTrigger.OnCellValueChange, CType(Combo(f, "ultraComboEditorOverrideFilterEvaluationTrigger").Value, FilterEvaluationTrigger))
+            ' Grid-wide settings.
+            Combo(f, "ultraComboEditorOverrideFilterEvaluationTrigger").Value = FilterEvaluationTrigger.OnEnterKey
+            Assert.Equal(FilterEvaluationTrigger.OnEnterKey, o.FilterEvaluationTrigger)
+            Combo(f, "ultraComboEditorOverrideFilterOperatorLocation").Value = FilterOperatorLocation.AboveOperand
+            Assert.Equal(FilterOperatorLocation.AboveOperand, o.FilterOperatorLocation)
+            Combo(f, "ultraComboEditorOverrideFilterOperatorDropDownItems").Value = FilterOperatorDropDownItems.Contains
+            Assert.Equal(FilterOperatorDropDownItems.Contains, o.FilterOperatorDropDownItems)
+            Combo(f, "ultraComboEditorFilterRowBorderStyle").Value = Infragistics.Win.UIElementBorderStyle.Dotted
+            Assert.Equal(Infragistics.Win.UIElementBorderStyle.Dotted, o.BorderStyleFilterRow)
+            CType(Ctl(f, "ultraTextEditorFilterRowPrompt"), Infragistics.Win.UltraWinEditors.UltraTextEditor).Text = "Type to filter"
+            Assert.Equal("Type to filter", o.FilterRowPrompt)
+            CType(Ctl(f, "ultraNumericEditorFilterRowSpacingBefore"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = 7
+            Assert.Equal(7, o.FilterRowSpacingBefore)
+            CType(Ctl(f, "ultraCheckEditorSeparator"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = False
+            Assert.Equal(0, CInt(o.SpecialRowSeparator And SpecialRowSeparator.FilterRow))
+            ' One column's own settings.
+            Dim column As UltraGridColumn = g.DisplayLayout.Bands(0).Columns("City")
+            Combo(f, "ultraComboEditorColumn").Value = column
+            Assert.True(Combo(f, "ultraComboEditorColumnFilterOperatorLocation").Enabled)
+            Combo(f, "ultraComboEditorColumnFilterOperatorLocation").Value = FilterOperatorLocation.WithOperand
+            Combo(f, "ultraComboEditorColumnFilterOperatorDefaultValue").Value = FilterOperatorDefaultValue.Contains
+            Assert.Equal(FilterOperatorLocation.WithOperand, column.FilterOperatorLocation)
+            Assert.Equal(FilterOperatorDefaultValue.Contains, column.FilterOperatorDefaultValue)
+            ' The filter row appearance button opens the picker on it.
+            Invoke(f, "UltraButtonFilterRowAppearance_Click", f, EventArgs.Empty)
+            Dim picker As frmAppearancePicker = CType(Ctl(f, "appearancePickerForm"), frmAppearancePicker)
+            Try
+                Assert.Same(o.FilterRowAppearance, CType(Ctl(picker, "propertyGrid"), PropertyGrid).SelectedObject)
+            Finally
+                picker.Dispose()
+            End Try
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UIElementsShowsThePropertiesAndAncestorsOfTheElementUnderTheMouse()
+        Dim f As New frmUIElements()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f, "gridUIElements")
+            Dim row As UltraGridRow = g.Rows(0)
+            Dim rowElement As New RowUIElement(g.DisplayLayout.UIElement, row)
+            rowElement.Rect = New Rectangle(0, 20, 400, 20)
+            Dim cellElement As New CellUIElement(rowElement, row.Cells("FirstName"))
+            cellElement.Rect = New Rectangle(10, 20, 100, 20)
+            Invoke(f, "gridUIElements_MouseEnterElement", g, New Infragistics.Win.UIElementEventArgs(cellElement))
+            Dim list As ListView = CType(Ctl(f, "lvwProperties"), ListView)
+            Assert.Equal("False", list.Items(0).SubItems(1).Text)
+            Assert.Equal("2", list.Items(10).SubItems(1).Text)
+            Assert.Equal(cellElement.Rect.ToString(), list.Items(12).SubItems(1).Text)
+            Dim ancestors As String = CType(Ctl(f, "txtAncestors"), TextBox).Text
+            Assert.StartsWith("UltraWinGrid.CellUIElement", ancestors)
+            Assert.Contains("UltraWinGrid.RowUIElement", ancestors)
+            ' Leaving the cell shows the row's ancestors.
+            Invoke(f, "gridUIElements_MouseLeaveElement", g, New Infragistics.Win.UIElementEventArgs(cellElement))
+            Assert.StartsWith("UltraWinGrid.RowUIElement", CType(Ctl(f, "txtAncestors"), TextBox).Text)
+            ' Alpha blending on.
+            CType(Ctl(f, "chkEnableAlphaBlending"), CheckBox).Checked = True
+            Assert.Equal(Infragistics.Win.AlphaBlendMode.Enabled, g.AlphaBlendMode)
+            Assert.NotNull(g.DisplayLayout.Appearance.ImageBackground)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FiltersCheckBoxesInstallEachDrawAndCreationFilter()
+        Dim f As New frmFilters()
+        Try
+            f.Show()
+            Dim basicDraw As UltraGrid = Grid(f, "ultraGridBasicDrawFilters")
+            CType(Ctl(f, "chkBasicDrawFilterUseFilter"), CheckBox).Checked = True
+            Assert.IsType(Of NoFocusRectDrawFilter)(basicDraw.DrawFilter)
+            CType(Ctl(f, "chkBasicDrawFilterUseFilter"), CheckBox).Checked = False
+            Assert.Null(basicDraw.DrawFilter)
+            ' Sort indicators draw the chosen pictures.
+            Dim sortGrid As UltraGrid = Grid(f, "ultraGridSortIndicators")
+            Assert.IsType(Of SortIndicatorDrawFilter)(sortGrid.DrawFilter)
+            Dim column As UltraGridColumn = sortGrid.DisplayLayout.Bands(0).Columns(0)
+            Dim indicator As New SortIndicatorUIElement(sortGrid.DisplayLayout.UIElement, column)
+            indicator.Rect = New Rectangle(0, 0, 16, 16)
+            Using bmp As New Bitmap(16, 16)
+                Using gr As Graphics = Graphics.FromImage(bmp)
+                    Dim params As New Infragistics.Win.UIElementDrawParams() With {.Graphics = gr, .Element = indicator}
+                    Assert.Equal(Infragistics.Win.DrawPhase.BeforeDrawForeground, sortGrid.DrawFilter.GetPhasesToFilter(params))
+                    Assert.True(sortGrid.DrawFilter.DrawElement(Infragistics.Win.DrawPhase.BeforeDrawForeground, params))
+                    column.SortIndicator = SortIndicator.None
+                    Assert.False(sortGrid.DrawFilter.DrawElement(Infragistics.Win.DrawPhase.BeforeDrawForeground, params))
+                End Using
+            End Using
+            ' Selected cells keep their own fore color.
+            Dim colorGrid As UltraGrid = Grid(f, "ultraGridSelectedCellForeColor")
+            CType(Ctl(f, "chkSelectedCellForeColorUseFilter"), CheckBox).Checked = True
+            Assert.IsType(Of SelectedCellForeColorDrawFilter)(colorGrid.DrawFilter)
+            Dim cell As UltraGridCell = colorGrid.Rows(3).Cells(1)
+            colorGrid.Selected.Cells.Add(cell)
+            Dim cellElement As New CellUIElement(colorGrid.DisplayLayout.UIElement, cell)
+            Dim text As New Infragistics.Win.TextUIElement(cellElement, "x")
+            Dim colorParams As New Infragistics.Win.UIElementDrawParams() With {.Element = text}
+            Assert.Equal(Infragistics.Win.DrawPhase.AfterDrawElement, colorGrid.DrawFilter.GetPhasesToFilter(colorParams))
+            colorGrid.DrawFilter.DrawElement(Infragistics.Win.DrawPhase.AfterDrawElement, colorParams)
+            Assert.Equal(Color.SlateBlue, colorParams.AppearanceData.ForeColor)
+            ' Group-by rows lose their expansion indicators (or get the custom picture).
+            CType(Ctl(f, "chkBasicCreationFilterUseFilter"), CheckBox).Checked = True
+            Dim groupGrid As UltraGrid = Grid(f, "ultraGridBasicCreationFilter")
+            Assert.IsType(Of RemoveGroupByRowExpansionIndicatorsCreationFilter)(groupGrid.CreationFilter)
+            CType(Ctl(f, "chkBasicCreationFilterAddCustomIndicator"), CheckBox).Checked = True
+            Dim groupRow As New GroupByRowUIElement(groupGrid.DisplayLayout.UIElement, groupGrid.Rows(0))
+            groupRow.ChildElements.Add(New Infragistics.Win.ExpansionIndicatorUIElement(groupRow))
+            groupGrid.CreationFilter.AfterCreateChildElements(groupRow)
+            Assert.Equal(1, groupRow.ChildElements.Count)
+            Assert.IsType(Of Infragistics.Win.ImageUIElement)(groupRow.ChildElements(0))
+            ' Preview rows get a button that expands and collapses the row.
+            CType(Ctl(f, "chkExpansionIndicatorsUseFilter"), CheckBox).Checked = True
+            Dim previewGrid As UltraGrid = Grid(f, "ultraGridExpansionIndicators")
+            Dim customer As UltraGridRow = previewGrid.Rows(0)
+            Dim rowElement As New RowUIElement(previewGrid.DisplayLayout.UIElement, customer)
+            Dim preview As New RowAutoPreviewUIElement(rowElement)
+            Dim previewText As New Infragistics.Win.TextUIElement(preview, "preview")
+            previewGrid.CreationFilter.AfterCreateChildElements(previewText)
+            Dim button As Infragistics.Win.ButtonUIElement = CType(previewText.ChildElements(0), Infragistics.Win.ButtonUIElement)
+            Assert.Equal("View Orders", button.Text)
+            Invoke(f, "OnPreviewRowExpansionButtonClick", button, New Infragistics.Win.UIElementEventArgs(button))
+            Assert.True(customer.Expanded)
+            Invoke(f, "OnPreviewRowExpansionButtonClick", button, New Infragistics.Win.UIElementEventArgs(button))
+            Assert.False(customer.Expanded)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Summaries52FormatsSummariesAndSetsTheSummaryOptions()
+        Dim f As New frmSummaries52()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f)
+            Dim uds As Infragistics.Win.UltraWinDataSource.UltraDataSource = CType(Ctl(f, "ultraDataSource1"), Infragistics.Win.UltraWinDataSource.UltraDataSource)
+            ' The Total cell is price times units.
+            Assert.Equal(50D, uds.Rows(1)("Total"))
+            Dim o As UltraGridOverride = g.DisplayLayout.Override
+            Assert.True((o.SummaryDisplayArea And SummaryDisplayAreas.GroupByRowsFooter) <> 0)
+            ' A sum picked in the summary dialog is shown as a right-aligned total.
+            Dim price As UltraGridColumn = g.DisplayLayout.Bands(0).Columns("Price")
+            Dim sum As SummarySettings = g.DisplayLayout.Bands(0).Summaries.Add("hhSum", SummaryType.Sum, price)
+            Invoke(f, "UltraGrid1_AfterSummaryDialog", g, New AfterSummaryDialogEventArgs() With {.Column = price, .SummariesChanged = True})
+            Assert.Equal("Total = {0:c}", sum.DisplayFormat)
+            Assert.Equal(Infragistics.Win.HAlign.Right, sum.Appearance.TextHAlign)
+            ' Options.
+            Combo(f, "ultraComboEditorGroupBySummaryDisplayStyle").Value = GroupBySummaryDisplayStyle.SummaryCells
+            Assert.Equal(GroupBySummaryDisplayStyle.SummaryCells, o.GroupBySummaryDisplayStyle)
+            CType(Ctl(f, "ultraTextEditorSummaryFooterCaption"), Infragistics.Win.UltraWinEditors.UltraTextEditor).Text = "Totals"
+            Assert.Equal("Totals", g.DisplayLayout.Bands(0).SummaryFooterCaption)
+            CType(Ctl(f, "ultraCheckEditorOutlookGroupBy"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = False
+            Assert.Equal(ViewStyleBand.Vertical, g.DisplayLayout.ViewStyleBand)
+            CType(Ctl(f, "ultraCheckEditorOutlookGroupBy"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = True
+            Assert.Equal(ViewStyleBand.OutlookGroupBy, g.DisplayLayout.ViewStyleBand)
+            CType(Ctl(f, "ultraNumericEditorSummaryFooterSpacingAfter"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = 6
+            Assert.Equal(6, o.SummaryFooterSpacingAfter)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TextSearchFindsTheTypedTextThroughTheFindDialog()
+        Dim f As New frmTextSearch()
+        Dim dialog As frmSearchInfo = Nothing
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f, "gridSearch")
+            Assert.Equal(500, g.Rows.Count)
+            ' The header menu acts on the column right-clicked last.
+            Dim lastName As UltraGridColumn = g.DisplayLayout.Bands(0).Columns("LastName")
+            f.GetType.GetField("m_oColumn", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, lastName)
+            Invoke(f, "mnuSortAsc_Click", f, EventArgs.Empty)
+            Assert.True(g.DisplayLayout.Bands(0).SortedColumns.Contains(lastName))
+            Invoke(f, "mnuRemoveSort_Click", f, EventArgs.Empty)
+            Assert.False(g.DisplayLayout.Bands(0).SortedColumns.Contains(lastName))
+            ' Find opens the dialog on that column; Find Next goes to the first match.
+            Invoke(f, "mnuFind_Click", f, EventArgs.Empty)
+            dialog = CType(Ctl(f, "m_searchForm"), frmSearchInfo)
+            Assert.True(dialog.Visible)
+            Assert.Equal("LastName", dialog.cboLookIn.SelectedItem)
+            dialog.txtSearch.Text = "nolan"
+            dialog.btnFindNext.PerformClick()
+            Assert.Equal("Nolan", g.ActiveRow.Cells("LastName").Text)
+            Assert.Equal("LastName", f.SearchInfo.lookIn)
+            ' Part of a field, case-sensitive, in any column.
+            dialog.cboLookIn.SelectedIndex = 0
+            dialog.cboContent.SelectedItem = frmTextSearch.SearchContentEnum.StartOfField
+            dialog.chkMatchCase.Checked = True
+            dialog.txtSearch.Text = "Grac"
+            dialog.btnFindNext.PerformClick()
+            Assert.Equal("Grace", g.ActiveRow.Cells("FirstName").Text)
+        Finally
+            If dialog IsNot Nothing Then dialog.Dispose()
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RowLayoutGroupsShowsTheEmployeesInTheirGroups()
+        Dim f As New frmRowLayoutGroups()
+        Try
+            f.Show()
+            Dim data As dsEmployees = CType(Ctl(f, "dsEmployees1"), dsEmployees)
+            Assert.Equal(9, data.Employees.Rows.Count)
+            Assert.Equal(36, data.Orders.Rows.Count)
+            ' Every order finds its employee through the relation.
+            Assert.Equal(4, data.Employees.Rows(0).GetChildRows("Employees_Orders").Length)
+            Dim g As UltraGrid = Grid(f, "ultraGrid1")
+            Assert.Equal(9, g.Rows.Count)
+            Dim band As UltraGridBand = g.DisplayLayout.Bands(0)
+            Assert.Equal(6, band.Groups.Count)
+            Assert.Equal("Full Name", band.Columns("LastName").RowLayoutColumnInfo.ParentGroupKey)
+            Assert.Equal(6, band.Groups("Personal Information").RowLayoutGroupInfo.SpanX)
         Finally
             f.Dispose()
         End Try

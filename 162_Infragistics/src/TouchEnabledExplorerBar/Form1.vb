@@ -7,7 +7,7 @@ Public Class Form1
     ''' The first ".." drops the executable's file name, so this points three folders above the
     ''' executable's folder. For example, C:\a\b\c\d\app.exe resolves to C:\a\Images\.
     ''' </summary>
-    Private ReadOnly _imagePath As String = Application.ExecutablePath & "\..\..\..\..\Images\"
+    Private ReadOnly _imagePath As String = IO.Path.GetFullPath(Application.ExecutablePath & "/../../../../Images/")
     Private Const ImageSuffix As String = ".ico"
 
     Public Sub New()

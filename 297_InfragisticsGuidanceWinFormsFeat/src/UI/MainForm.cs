@@ -11,7 +11,7 @@ namespace Infragistics.Guidance.WinForms.FeatureBrowser.UI
    using System.Drawing;
    using Infragistics.Guidance.WinForms.FeatureBrowser.Domain;
    using System.Collections.Generic;
-   using Infragistics.Guidance.WinForms.FeatureBrowser.Properties;
+   using Resources = Infragistics.Guidance.WinForms.FeatureBrowser.Properties.Resources;
    using Infragistics.Win.FormattedLinkLabel;
 
    public partial class MainForm : Form, IFeatureBrowserView

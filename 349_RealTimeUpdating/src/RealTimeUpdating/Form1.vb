@@ -158,9 +158,9 @@ Public Class Form1
             Me.coMilesInRace.Enabled = False
             Me.coRefreshInterval.Enabled = False
             Me.cmdNewRace.Enabled = False
-            CarStatsGeneratorInstance.StartRace()
+            CarStatsGeneratorInstance.Start()
         Else
-            CarStatsGeneratorInstance.StopRace()
+            CarStatsGeneratorInstance.Stop()
             Me.cmdStartStopRace.Text = My.Resources.StartRace
             Me.coMilesInRace.Enabled = True
             Me.coRefreshInterval.Enabled = True

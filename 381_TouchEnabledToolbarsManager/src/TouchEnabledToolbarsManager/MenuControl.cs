@@ -133,7 +133,7 @@ namespace TouchEnabledToolbarsManager
             // fixed, so each Create method registers them anew on every call.
             UltraToolbar tbr = this.ultraToolbarsManager1.Toolbars[MainMenuId];
             PopupMenuTool fileMenu = new PopupMenuTool("file_menu");
-            fileMenu.SharedProps.Caption = Resources.Menu_Tool_File;
+            fileMenu.SharedProps.Caption = Properties.Resources.Menu_Tool_File;
             this.ultraToolbarsManager1.Tools.Add(fileMenu);
             tbr.Tools.Add(fileMenu);
             // These keys must already exist in the manager's root Tools collection (added in
@@ -149,7 +149,7 @@ namespace TouchEnabledToolbarsManager
         {
             UltraToolbar tbr = this.ultraToolbarsManager1.Toolbars[MainMenuId];
             PopupMenuTool editMenu = new PopupMenuTool("edit_menu");
-            editMenu.SharedProps.Caption = Resources.Menu_Tool_Edit;
+            editMenu.SharedProps.Caption = Properties.Resources.Menu_Tool_Edit;
             this.ultraToolbarsManager1.Tools.Add(editMenu);
             tbr.Tools.Add(editMenu);
             editMenu.Tools.Add(this.ultraToolbarsManager1.Tools["Cut"]);
@@ -165,7 +165,7 @@ namespace TouchEnabledToolbarsManager
         {
             UltraToolbar tbr = this.ultraToolbarsManager1.Toolbars[MainMenuId];
             PopupMenuTool formatMenu = new PopupMenuTool("format_menu");
-            formatMenu.SharedProps.Caption = Resources.Menu_Tool_Format;
+            formatMenu.SharedProps.Caption = Properties.Resources.Menu_Tool_Format;
             this.ultraToolbarsManager1.Tools.Add(formatMenu);
             tbr.Tools.Add(formatMenu);
             formatMenu.Tools.Add(this.ultraToolbarsManager1.Tools["Bold"]);
@@ -181,7 +181,7 @@ namespace TouchEnabledToolbarsManager
         public void CreateLibraryMenu()
         {
             PopupMenuTool popupMenu = new PopupMenuTool("LibraryMenu");
-            popupMenu.SharedProps.Caption = Resources.Menu_Tool_Library;
+            popupMenu.SharedProps.Caption = Properties.Resources.Menu_Tool_Library;
             ListTool subMenu = new ListTool("listTool");
 
             //Add single component tool to the manager
@@ -197,10 +197,10 @@ namespace TouchEnabledToolbarsManager
             this.ultraToolbarsManager1.Toolbars[0].Tools.Add(subMenu);
 
             //Set some values by code with text field
-            subMenu.ListToolItems.Add("IG Home", Resources.IGHome_Page);
-            subMenu.ListToolItems.Add("IG Products", Resources.IGProducts_Page);
-            subMenu.ListToolItems.Add("IG Support", Resources.IGSupport_Page);
-            subMenu.ListToolItems.Add("IG Documentation", Resources.IGDocumentation_Page);
+            subMenu.ListToolItems.Add("IG Home", Properties.Resources.IGHome_Page);
+            subMenu.ListToolItems.Add("IG Products", Properties.Resources.IGProducts_Page);
+            subMenu.ListToolItems.Add("IG Support", Properties.Resources.IGSupport_Page);
+            subMenu.ListToolItems.Add("IG Documentation", Properties.Resources.IGDocumentation_Page);
 
             //Add child tools to the popupMenu
             popupMenu.Tools.AddTool("listTool");
@@ -229,12 +229,12 @@ namespace TouchEnabledToolbarsManager
             taskPaneToolbar.Tools.AddTool("Tool2");
             taskPaneToolbar.Tools.AddTool("Tool3");
 
-            one.SharedProps.Caption = Resources.TaskPane_Tool1;
-            two.SharedProps.Caption = Resources.TaskPane_Tool2;
-            three.SharedProps.Caption = Resources.TaskPane_Tool3;
-            one.HeaderCaption = Resources.TaskPane_Tool1;
-            two.HeaderCaption = Resources.TaskPane_Tool2;
-            three.HeaderCaption = Resources.TaskPane_Tool3;
+            one.SharedProps.Caption = Properties.Resources.TaskPane_Tool1;
+            two.SharedProps.Caption = Properties.Resources.TaskPane_Tool2;
+            three.SharedProps.Caption = Properties.Resources.TaskPane_Tool3;
+            one.HeaderCaption = Properties.Resources.TaskPane_Tool1;
+            two.HeaderCaption = Properties.Resources.TaskPane_Tool2;
+            three.HeaderCaption = Properties.Resources.TaskPane_Tool3;
             one.AutoActivateControl = Infragistics.Win.DefaultableBoolean.True;
             taskPaneToolbar.AllowNavigationViaMenu = Infragistics.Win.DefaultableBoolean.True;
             // A control has one parent, so each Add moves the control out of ultraGroupBox1 before
@@ -271,13 +271,13 @@ namespace TouchEnabledToolbarsManager
 
         private void LoadTree()
         {
-            UltraTreeNode node = this.ultraTree1.Nodes.Add(Resources.WorldFlags);
+            UltraTreeNode node = this.ultraTree1.Nodes.Add(Properties.Resources.WorldFlags);
 
-            node.Nodes.Add(Resources.USA).LeftImages.Add(ResourceManager.GetImage("USA_flag.png"));
-            node.Nodes.Add(Resources.GreatBritain).LeftImages.Add(ResourceManager.GetImage("UK_flag.png"));
-            node.Nodes.Add(Resources.France).LeftImages.Add(ResourceManager.GetImage("France_flag.png"));
-            node.Nodes.Add(Resources.Norway).LeftImages.Add(ResourceManager.GetImage("Norway_flag.png"));
-            node.Nodes.Add(Resources.Japan).LeftImages.Add(ResourceManager.GetImage("Japan_flag.png"));
+            node.Nodes.Add(Properties.Resources.USA).LeftImages.Add(ResourceManager.GetImage("USA_flag.png"));
+            node.Nodes.Add(Properties.Resources.GreatBritain).LeftImages.Add(ResourceManager.GetImage("UK_flag.png"));
+            node.Nodes.Add(Properties.Resources.France).LeftImages.Add(ResourceManager.GetImage("France_flag.png"));
+            node.Nodes.Add(Properties.Resources.Norway).LeftImages.Add(ResourceManager.GetImage("Norway_flag.png"));
+            node.Nodes.Add(Properties.Resources.Japan).LeftImages.Add(ResourceManager.GetImage("Japan_flag.png"));
 
             // Expands after the five flag nodes are added, so they show as soon as the WorldFlags
             // popup opens.

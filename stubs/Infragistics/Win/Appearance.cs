@@ -41,7 +41,7 @@ namespace Infragistics.Win
         public Alpha ImageBackgroundAlpha { get; set; }
         public BackHatchStyle BackHatchStyle { get; set; }
         public System.Windows.Forms.Cursor Cursor { get; set; }
-        public ImageBackgroundOrigin ImageBackgroundOrigin { get; set; }
+        public override ImageBackgroundOrigin ImageBackgroundOrigin { get; set; }
         public Color BorderColor3DBase { get; set; }
         public Color BackColorDisabled { get; set; }
         public Color BorderColor2 { get; set; }
@@ -58,7 +58,7 @@ namespace Infragistics.Win
         }
 
         /// <summary>An animated image set here starts playing (see AnimatedImageManager).</summary>
-        public Image ImageBackground
+        public override Image ImageBackground
         {
             get { return this.imageBackground; }
             set { this.imageBackground = value; AnimatedImageManager.Animate(value); }
@@ -82,7 +82,7 @@ namespace Infragistics.Win
             return copy;
         }
         public GradientAlignment BackGradientAlignment { get; set; }
-        public ImageBackgroundStyle ImageBackgroundStyle { get; set; }
+        public override ImageBackgroundStyle ImageBackgroundStyle { get; set; }
         public TextTrimming TextTrimming { get; set; }
         public string TextHAlignAsString { get; set; }
         public HAlign ImageHAlign { get; set; }
@@ -102,5 +102,9 @@ namespace Infragistics.Win
                 || ((props & AppearancePropFlags.ImageHAlign) != 0 && this.ImageHAlign != HAlign.Default)
                 || ((props & AppearancePropFlags.ImageVAlign) != 0 && this.ImageVAlign != VAlign.Default);
         }
-    }
+    		public void ResetBackColor()
+		{
+			this.BackColor = System.Drawing.Color.Empty;
+		}
+	}
 }

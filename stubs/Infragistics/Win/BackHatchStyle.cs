@@ -6,6 +6,7 @@ namespace Infragistics.Win
 		Default,
 		None,
 		Cross,
-		LargeConfetti
+		LargeConfetti,
+		LightHorizontal
 	}
 }

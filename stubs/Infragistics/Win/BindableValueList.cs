@@ -12,7 +12,7 @@ namespace Infragistics.Win
 			this.ValueListItems = items;
 		}
 
-		public event EventHandler<EditorCheckedListSettings.CheckStateChangedEventArgs> CheckStateChanged;
+		public event EditorCheckedListSettings.CheckStateChangedHandler CheckStateChanged;
 
 		public ValueListItemsCollection ValueListItems { get; private set; }
 
@@ -65,7 +65,7 @@ namespace Infragistics.Win
 
 		internal void OnCheckStateChanged(ValueListItem item)
 		{
-			EventHandler<EditorCheckedListSettings.CheckStateChangedEventArgs> handler = this.CheckStateChanged;
+			EditorCheckedListSettings.CheckStateChangedHandler handler = this.CheckStateChanged;
 			if (handler != null)
 				handler(this, new EditorCheckedListSettings.CheckStateChangedEventArgs(item));
 		}

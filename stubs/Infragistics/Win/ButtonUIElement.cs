@@ -3,6 +3,7 @@ namespace Infragistics.Win
 {
 	public class ButtonUIElement : ButtonWithTextUIElementBase
 	{
+		public Appearance Appearance { get; set; }
 		public ButtonUIElement(UIElement parent)
 			: base(parent)
 		{

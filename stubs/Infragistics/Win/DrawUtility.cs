@@ -8,6 +8,17 @@ namespace Infragistics.Win
 {
 	public class DrawUtility
 	{
+		/// <summary>A new bitmap holding a copy of the image (drawn through the attributes when given).</summary>
+		public static Image CopyImage(Image image, System.Drawing.Imaging.ImageAttributes imageAttributes)
+		{
+			if (image == null)
+				return null;
+			Bitmap copy = new Bitmap(image.Width, image.Height);
+			using (Graphics g = Graphics.FromImage(copy))
+				g.DrawImage(image, new Rectangle(0, 0, image.Width, image.Height), 0, 0, image.Width, image.Height, GraphicsUnit.Pixel, imageAttributes);
+			return copy;
+		}
+
 		private static SizeF? screenDpi;
 
 		// The DPI of the screen, read once.
@@ -25,10 +36,10 @@ namespace Infragistics.Win
 			internal set { screenDpi = value; }
 		}
 
-		// The icon as a bitmap.
+		// The icon as a bitmap (none for no icon).
 		public static Bitmap IconToBitmap(Icon icon)
 		{
-			return icon.ToBitmap();
+			return icon == null ? null : icon.ToBitmap();
 		}
 
 		// Draws the source part of the image into the destination, clipped to the invalid rect,

@@ -89,6 +89,9 @@ namespace Infragistics.Win
 			this.ListSeparator = null;
 		}
 
+		/// <summary>The handler of a list's CheckStateChanged event.</summary>
+		public delegate void CheckStateChangedHandler(object sender, CheckStateChangedEventArgs e);
+
 		/// <summary>The arguments of a list's CheckStateChanged event: the item whose check state changed.</summary>
 		public class CheckStateChangedEventArgs : EventArgs
 		{

@@ -17,7 +17,13 @@ namespace Infragistics.Win
 		public System.Windows.Forms.TextBox TextBox
 		{
 			get { return this.textBox ?? (this.textBox = new System.Windows.Forms.TextBox()); }
-			internal set { this.textBox = value; }
+			internal set
+			{
+				this.textBox = value;
+				// A control that gives the editor its own text box is the editor's host: the value is its text.
+				if (value != null)
+					this.Host(value, () => value.Text, v => value.Text = v == null ? string.Empty : v.ToString());
+			}
 		}
 
 		public override int SelectionStart

@@ -7,6 +7,19 @@ namespace Infragistics.Win
 {
 	public abstract class EmbeddableEditorBase
 	{
+		/// <summary>What an editor is asked to size (its owner and the owner's context).</summary>
+		public struct EditorSizeInfo
+		{
+			public EditorSizeInfo(EmbeddableEditorOwnerBase owner, object ownerContext)
+			{
+				this.Owner = owner;
+				this.OwnerContext = ownerContext;
+			}
+
+			public EmbeddableEditorOwnerBase Owner { get; private set; }
+			public object OwnerContext { get; private set; }
+		}
+
 		protected EmbeddableEditorBase()
 		{
 		}
@@ -57,7 +70,33 @@ namespace Infragistics.Win
 			get { return true; }
 		}
 
-		public virtual object Value { get; set; }
+		private object value;
+		private System.Func<object> hostValueGetter;
+		private System.Action<object> hostValueSetter;
+
+		/// <summary>The control that hosts the editor as its own (null for an editor of cells or nodes).</summary>
+		internal Control HostControl { get; private set; }
+
+		/// <summary>Makes the editor the control's own: its Value is then the control's value.</summary>
+		internal void Host(Control control, System.Func<object> getValue, System.Action<object> setValue)
+		{
+			this.HostControl = control;
+			this.hostValueGetter = getValue;
+			this.hostValueSetter = setValue;
+		}
+
+		/// <summary>The value edited (the host control's value for a control's own editor; otherwise kept as set).</summary>
+		public virtual object Value
+		{
+			get { return this.hostValueGetter != null ? this.hostValueGetter() : this.value; }
+			set
+			{
+				if (this.hostValueSetter != null)
+					this.hostValueSetter(value);
+				else
+					this.value = value;
+			}
+		}
 
 		public virtual string CurrentEditText
 		{

@@ -19,5 +19,11 @@ namespace Infragistics.Win
 		public object OwnerContext { get; private set; }
 		public EmbeddableEditorOwnerBase Owner { get; private set; }
 		public EmbeddableEditorBase Editor { get; private set; }
+
+		/// <summary>Whether the element draws hot-tracked: the mouse pointer is over it.</summary>
+		public bool IsHotTracking
+		{
+			get { return this.IsMouseOverElement; }
+		}
 	}
 }

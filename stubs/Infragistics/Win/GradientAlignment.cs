@@ -6,5 +6,6 @@ namespace Infragistics.Win
 		Default,
 		Element,
 		Container,
+		Form,
 	}
 }

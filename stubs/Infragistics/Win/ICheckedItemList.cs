@@ -5,7 +5,7 @@ namespace Infragistics.Win
 {
 	public interface ICheckedItemList
 	{
-		event EventHandler<EditorCheckedListSettings.CheckStateChangedEventArgs> CheckStateChanged;
+		event EditorCheckedListSettings.CheckStateChangedHandler CheckStateChanged;
 
 		/// <summary>The check state of the item at the index.</summary>
 		System.Windows.Forms.CheckState GetCheckState(int index);

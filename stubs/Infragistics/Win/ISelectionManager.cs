@@ -3,5 +3,7 @@ namespace Infragistics.Win
 {
 	public interface ISelectionManager
 	{
+		/// <summary>Selects the item (after clearing the selection when asked); false when the item is not selected.</summary>
+		bool SelectItem(ISelectableItem item, bool clearExistingSelection);
 	}
 }

@@ -15,6 +15,14 @@ namespace Infragistics.Win
 		{
 		}
 
+		private static readonly Infragistics.Shared.ResourceCustomizer customizer = new Infragistics.Shared.ResourceCustomizer();
+
+		/// <summary>Customized strings of the library.</summary>
+		public static Infragistics.Shared.ResourceCustomizer Customizer
+		{
+			get { return customizer; }
+		}
+
 		public static object GetObject(string name)
 		{
 			Size size;

@@ -4,7 +4,7 @@ using System.Windows.Forms;
 
 namespace Infragistics.Win
 {
-	public class TextUIElement : UIElement
+	public class TextUIElement : TextUIElementBase
 	{
 		public TextUIElement(UIElement parent, string text)
 			: base(parent)

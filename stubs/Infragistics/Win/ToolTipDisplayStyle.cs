@@ -8,5 +8,6 @@ namespace Infragistics.Win
 		BalloonTip,
 		Office2007,
 		WindowsVista,
+		BalloonTipWithImage,
 	}
 }

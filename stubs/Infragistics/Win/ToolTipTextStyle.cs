@@ -6,5 +6,6 @@ namespace Infragistics.Win
 		Default = 0,
 		Raw = 1,
 		Formatted = 2,
+		Smart = 3,
 	}
 }

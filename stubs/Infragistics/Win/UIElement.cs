@@ -17,6 +17,9 @@ namespace Infragistics.Win
 			this.parent = parent;
 		}
 
+		/// <summary>What gives the element's tooltip (none: the element shows no tooltip of its own).</summary>
+		public IToolTipItem ToolTipItem { get; set; }
+
 		public UIElement Parent
 		{
 			get { return this.parent; }
@@ -52,6 +55,64 @@ namespace Infragistics.Win
 		}
 
 		/// <summary>The rectangle less the widths of the element's border on its border sides.</summary>
+		/// <summary>Whether the user can size the element (plain elements can't).</summary>
+		public virtual bool Adjustable
+		{
+			get { return false; }
+		}
+
+		/// <summary>The part of the element its parents leave visible.</summary>
+		public Rectangle ClipRect
+		{
+			get { return this.parent == null ? this.Rect : Rectangle.Intersect(this.Rect, this.parent.ClipRect); }
+		}
+
+		/// <summary>The cursor over the element (the default one).</summary>
+		public virtual Cursor Cursor
+		{
+			get { return Cursors.Default; }
+		}
+
+		public virtual bool Enabled
+		{
+			get { return this.parent == null || this.parent.Enabled; }
+		}
+
+		public bool HasChildElements
+		{
+			get { return this.ChildElements.Count > 0; }
+		}
+
+		/// <summary>Whether the element is being drawn right now (the stand-in draws outside of these calls).</summary>
+		public bool IsDrawing
+		{
+			get { return false; }
+		}
+
+		/// <summary>Whether the element gets drawn (every element of the stand-in does).</summary>
+		public virtual bool IsElementDrawn
+		{
+			get { return true; }
+		}
+
+		/// <summary>Whether the whole element lies inside what its parents show.</summary>
+		public bool IsFullyVisible
+		{
+			get { return this.ClipRect == this.Rect; }
+		}
+
+		/// <summary>How many ancestors the element has.</summary>
+		public int NestDepth
+		{
+			get
+			{
+				int depth = 0;
+				for (UIElement element = this.parent; element != null; element = element.parent)
+					depth++;
+				return depth;
+			}
+		}
+
 		public Rectangle RectInsideBorders
 		{
 			get
@@ -63,9 +124,13 @@ namespace Infragistics.Win
 			}
 		}
 
+		private UIElementBorderStyle borderStyle = UIElementBorderStyle.None;
+
+		/// <summary>The element's border (None unless set or overridden).</summary>
 		public virtual UIElementBorderStyle BorderStyle
 		{
-			get { return UIElementBorderStyle.None; }
+			get { return this.borderStyle; }
+			set { this.borderStyle = value; }
 		}
 
 		public virtual Border3DSide BorderSides

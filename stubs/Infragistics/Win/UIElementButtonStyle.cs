@@ -19,5 +19,6 @@ namespace Infragistics.Win
         Borderless,
         ToolbarButton,
         Office2007RibbonButton,
+        Office2013Button,
     }
 }

@@ -33,6 +33,8 @@ namespace Infragistics.Win
 		public DrawPhase DrawPhase { get; set; }
 		/// <summary>The element being drawn.</summary>
 		public UIElement Element { get; set; }
+		/// <summary>The font the element's text is drawn in.</summary>
+		public System.Drawing.Font Font { get; set; }
 		public System.Drawing.Rectangle ElementDrawingRect { get; set; }
 		public AppearanceData AppearanceData;
 

@@ -7,6 +7,17 @@ namespace Infragistics.Win
 	{
 		/// <summary>The name of the loaded style library the control takes its styles from.</summary>
 		public string StyleLibraryName { get; set; }
+
+		/// <summary>Plays the wave file (hands on to the framework's sound player; Async returns at once).</summary>
+		public static void PlaySound(string fileName, SoundFlags flags)
+		{
+			System.Media.SoundPlayer player = new System.Media.SoundPlayer(fileName);
+			player.Load();
+			if ((flags & SoundFlags.Async) != 0)
+				player.Play();
+			else
+				player.PlaySync();
+		}
 		public DefaultableBoolean UseOsThemes { get; set; }
 
 		// Tells the control that the DPI it is shown at has changed; the control repaints.

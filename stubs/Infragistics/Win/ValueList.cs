@@ -6,6 +6,13 @@ namespace Infragistics.Win
 		public System.Drawing.Size PreferredDropDownSize { get; set; }
 		private readonly ValueListItemsCollection valueListItems = new ValueListItemsCollection();
 
+		/// <summary>A value list over items kept elsewhere (an option set's items).</summary>
+		internal ValueList(ValueListItemsCollection items)
+			: this()
+		{
+			this.valueListItems = items;
+		}
+
 		public ValueList()
 		{
 		}
@@ -120,8 +127,36 @@ namespace Infragistics.Win
 		{
 		}
 
+		private int selectedIndex = -1;
+
+		/// <summary>The option set whose items the list is (its selected item is the set's checked item).</summary>
+		internal Infragistics.Win.UltraWinEditors.UltraOptionSet OptionSet { get; set; }
+
 		/// <summary>The index of the selected item, -1 for none.</summary>
-		public int SelectedIndex { get; set; } = -1;
+		public int SelectedIndex
+		{
+			get { return this.OptionSet != null ? this.OptionSet.CheckedIndex : this.selectedIndex; }
+			set
+			{
+				if (this.OptionSet != null)
+					this.OptionSet.CheckedIndex = value;
+				else
+					this.selectedIndex = value;
+			}
+		}
+
+		/// <summary>The selected item (null for none).</summary>
+		public ValueListItem SelectedItem
+		{
+			get { return this.SelectedIndex >= 0 && this.SelectedIndex < this.valueListItems.Count ? this.valueListItems[this.SelectedIndex] : null; }
+		}
+
+		/// <summary>The index of the selected item (-1 for none).</summary>
+		public int SelectedItemIndex
+		{
+			get { return this.SelectedIndex; }
+			set { this.SelectedIndex = value; }
+		}
 
 		int IValueList.SelectedItemIndex
 		{

@@ -1,4 +1,6 @@
-namespace RibbonTabItemVisibility.Resources.SamplesBrowser {
+// Not RibbonTabItemVisibility.Resources.SamplesBrowser: a namespace RibbonTabItemVisibility.Resources would hide
+// Properties.Resources from RibbonControl's "Resources." reads.
+namespace RibbonTabItemVisibility.SamplesBrowserResources {
     /// <summary>
     ///   A strongly-typed resource class, for looking up localized strings, etc.
     /// </summary>

@@ -13,6 +13,14 @@ namespace Infragistics.Documents.Excel
 
 		public string Name { get; set; }
 
+		private WorksheetShapeCollection shapes;
+
+		/// <summary>The shapes (charts) placed on the worksheet.</summary>
+		public WorksheetShapeCollection Shapes
+		{
+			get { return this.shapes ?? (this.shapes = new WorksheetShapeCollection { Worksheet = this }); }
+		}
+
 		public WorksheetRowCollection Rows
 		{
 			get { return this.rows; }
@@ -37,7 +45,7 @@ namespace Infragistics.Documents.Excel
 		}
 
 		/// <summary>The default column width and its unit, as set.</summary>
-		public double DefaultColumnWidth { get; private set; }
+		public double DefaultColumnWidth { get; set; }
 		internal WorksheetColumnWidthUnit DefaultColumnWidthUnit { get; private set; }
 
 		public void SetDefaultColumnWidth(double value, WorksheetColumnWidthUnit units)

@@ -16,6 +16,9 @@ namespace Infragistics.Documents.Excel
 
 		public int Index { get; private set; }
 
+		/// <summary>The row height in twentieths of a point, as set (-1: the default height).</summary>
+		public int Height { get; set; } = -1;
+
 		public WorksheetCellCollection Cells
 		{
 			get { return this.cells; }

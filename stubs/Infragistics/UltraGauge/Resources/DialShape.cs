@@ -4,6 +4,8 @@ namespace Infragistics.UltraGauge.Resources
 	public enum DialShape
 	{
 		Circular,
-		Rectangular
+		Rectangular,
+		Dish,
+		Pipe
 	}
 }

@@ -8,7 +8,7 @@ namespace Infragistics.UltraGauge.Resources
 		/// <summary>The value the marker shows.</summary>
 		public object Value { get; set; }
 		/// <summary>The step the value is rounded to when it is dragged.</summary>
-		public double Precision { get; set; }
+		public object Precision { get; set; }
 		/// <summary>Whether the user may drag the marker to a new value.</summary>
 		public bool AllowDrag { get; set; }
 		/// <summary>How the marker moves towards a new value (kept as set; the stand-in moves it at once).</summary>

@@ -8,6 +8,7 @@ namespace Infragistics.UltraGauge.Resources
 		Horizontal,
 		ForwardDiagonal,
 		BackwardDiagonal,
-		Center
+		Center,
+		VerticalCenter
 	}
 }

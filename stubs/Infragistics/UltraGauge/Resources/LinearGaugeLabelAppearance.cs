@@ -3,12 +3,9 @@ using System.Drawing;
 
 namespace Infragistics.UltraGauge.Resources
 {
-	public class LinearGaugeLabelAppearance
+	public class LinearGaugeLabelAppearance : GaugeScaleLabelsAppearance
 	{
-		public BrushElementCollection BrushElements { get; } = new BrushElementCollection();
 		public double Extent { get; set; }
-		public BrushElement BrushElement { get; set; }
-		public Font Font { get; set; }
 		public GaugeShadow Shadow { get; } = new GaugeShadow();
 		public LinearTickmarkZPosition ZPosition { get; set; }
 	}

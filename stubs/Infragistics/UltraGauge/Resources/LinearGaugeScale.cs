@@ -1,9 +1,8 @@
 // Stand-in for the vendor control library (not its code): a scale of a linear gauge: axes, labels, tick marks and markers between a start and an end extent.
 namespace Infragistics.UltraGauge.Resources
 {
-	public class LinearGaugeScale : GaugeComponent
+	public class LinearGaugeScale : GaugeScale
 	{
-		public AxisCollection Axes { get; } = new AxisCollection();
 		public BrushElementCollection BrushElements { get; } = new BrushElementCollection();
 		public LinearGaugeLabelAppearance Labels { get; } = new LinearGaugeLabelAppearance();
 		public LinearGaugeTickmarkAppearance MajorTickmarks { get; } = new LinearGaugeTickmarkAppearance();

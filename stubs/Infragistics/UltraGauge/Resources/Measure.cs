@@ -4,6 +4,7 @@ namespace Infragistics.UltraGauge.Resources
 	public enum Measure
 	{
 		Percent,
-		Pixels
+		Pixels,
+		Pixel
 	}
 }

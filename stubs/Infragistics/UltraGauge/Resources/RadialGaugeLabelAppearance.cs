@@ -3,14 +3,10 @@ using System.Drawing;
 
 namespace Infragistics.UltraGauge.Resources
 {
-	public class RadialGaugeLabelAppearance
+	public class RadialGaugeLabelAppearance : GaugeScaleLabelsAppearance
 	{
-		public BrushElementCollection BrushElements { get; } = new BrushElementCollection();
-		public Font Font { get; set; }
 		public GaugeShadow Shadow { get; } = new GaugeShadow();
 		public double Extent { get; set; }
-		public double PreTerminal { get; set; }
-		public double PostInitial { get; set; }
 		public double SpanMaximum { get; set; }
 		public string FormatString { get; set; }
 	}

@@ -1,9 +1,8 @@
 // Stand-in for the vendor control library (not its code): a scale of a radial gauge between two angles, keeping what is set.
 namespace Infragistics.UltraGauge.Resources
 {
-	public class RadialGaugeScale : GaugeComponent
+	public class RadialGaugeScale : GaugeScale
 	{
-		public AxisCollection Axes { get; } = new AxisCollection();
 		public BrushElementCollection BrushElements { get; } = new BrushElementCollection();
 		public RadialGaugeLabelAppearance Labels { get; } = new RadialGaugeLabelAppearance();
 		public RadialGaugeTickmarkAppearance MajorTickmarks { get; } = new RadialGaugeTickmarkAppearance();

@@ -3,11 +3,9 @@ using System.Drawing;
 
 namespace Infragistics.UltraGauge.Resources
 {
-	public class RadialGradientBrushElement : BrushElement
+	public class RadialGradientBrushElement : RadialGradientBrushElementBase
 	{
 		public Color CenterColor { get; set; }
 		public Color SurroundColor { get; set; }
-		public PointF CenterPoint { get; set; }
-		public PointF FocusScales { get; set; }
 	}
 }

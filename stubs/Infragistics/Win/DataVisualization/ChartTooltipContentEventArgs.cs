@@ -7,9 +7,9 @@ namespace Infragistics.Win.DataVisualization
     {
         public ChartTooltipContentEventArgs(DataContext dataContext)
         {
-            this.DataContext = dataContext;
+            this.DataContext = dataContext as ChartDataContext ?? new ChartDataContext { Item = dataContext == null ? null : dataContext.Item };
         }
 
-        public DataContext DataContext { get; private set; }
+        public ChartDataContext DataContext { get; private set; }
     }
 }

@@ -3,5 +3,6 @@ namespace Infragistics.Win.DataVisualization
 {
     public class FinalValueLayer : Series
     {
+        public FinalValueSelectionMode FinalValueSelectionMode { get; set; }
     }
 }

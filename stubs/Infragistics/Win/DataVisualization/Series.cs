@@ -4,6 +4,16 @@ namespace Infragistics.Win.DataVisualization
     public abstract class Series
     {
         public object DataSource { get; set; }
+
+        /// <summary>Asked for the control to show as the tooltip of the item under the pointer.</summary>
+        public event ChartTooltipContentHandler TooltipContentUpdating;
+
+        /// <summary>The tooltip control for the item (what the handler gives, or null), as the map asks when the pointer rests on an item.</summary>
+        public System.Windows.Forms.Control GetTooltipContent(object item)
+        {
+            ChartTooltipContentHandler handler = this.TooltipContentUpdating;
+            return handler == null ? null : handler(this, new ChartTooltipContentEventArgs(new ChartDataContext { Item = item, Series = this }));
+        }
         public Brush Brush { get; set; }
         public double Thickness { get; set; }
         public bool IsHighlightingEnabled { get; set; }
@@ -11,6 +21,8 @@ namespace Infragistics.Win.DataVisualization
         public bool ShowDefaultTooltip { get; set; }
         public double AreaFillOpacity { get; set; }
         public string Title { get; set; }
+        public string Name { get; set; }
+        public double Opacity { get; set; } = 1;
         public bool IsTransitionInEnabled { get; set; }
 
         /// <summary>Milliseconds a change of the values takes to animate.</summary>

@@ -59,6 +59,15 @@ namespace Infragistics.Win.DataVisualization
         public double YAxisTickStrokeThickness { get; set; }
         public Brush XAxisTickStroke { get; set; }
         public Brush YAxisTickStroke { get; set; }
+        public CategoryTransitionInMode TransitionInMode { get; set; }
+        public TransitionInSpeedType TransitionInSpeedType { get; set; }
+
+        /// <summary>Milliseconds the series take to come in.</summary>
+        public int TransitionInDuration { get; set; }
+        public bool IsTransitionInEnabled { get; set; }
+
+        /// <summary>Milliseconds a change of the data takes to show.</summary>
+        public int TransitionDuration { get; set; }
         public System.Collections.ObjectModel.Collection<MarkerType> MarkerTypes { get; } = new System.Collections.ObjectModel.Collection<MarkerType>();
 
         public void BeginInit()

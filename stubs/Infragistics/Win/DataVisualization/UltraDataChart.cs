@@ -26,7 +26,7 @@ namespace Infragistics.Win.DataVisualization
         {
         }
 
-        public Collection<Series> Series { get; } = new Collection<Series>();
+        public SeriesCollection Series { get; } = new SeriesCollection();
         public Brush PlotAreaBackground { get; set; }
         public Brush DefaultAxisMajorStroke { get; set; }
         public bool VerticalZoomable { get; set; }
@@ -62,6 +62,16 @@ namespace Infragistics.Win.DataVisualization
         /// <summary>Lets the axes work out their ranges afresh (the stand-in keeps no computed ranges, so there is nothing to drop).</summary>
         public void ResetAxes()
         {
+        }
+
+        /// <summary>Saves the chart's image (as drawn) to a file in the given format.</summary>
+        public void SaveTo(string fileName, System.Drawing.Imaging.ImageFormat format)
+        {
+            using (System.Drawing.Bitmap bitmap = new System.Drawing.Bitmap(System.Math.Max(1, this.Width), System.Math.Max(1, this.Height)))
+            {
+                this.DrawToBitmap(bitmap, new System.Drawing.Rectangle(0, 0, bitmap.Width, bitmap.Height));
+                bitmap.Save(fileName, format);
+            }
         }
 
         /// <summary>Shows the whole plot again.</summary>

@@ -17,6 +17,11 @@ namespace Infragistics.Win.DataVisualization
         public double WindowRectMinWidth { get; set; }
         public Rectangle WorldRect { get; set; }
         public bool Zoomable { get; set; }
+        public double TitleFontSize { get; set; }
+        /// <summary>The part of the world shown (fractions of the world rectangle).</summary>
+        public Rectangle WindowRect { get; set; }
+        public System.Guid XAxisId { get; set; }
+        public System.Guid YAxisId { get; set; }
 
         public void SetImagery(GeographicMapImagery imagery)
         {

@@ -3,7 +3,7 @@ namespace Infragistics.Win.DataVisualization
 {
     public class ValueBrushScale
     {
-        public BrushCollection Brushes { get; set; }
+        public BrushCollection Brushes { get; set; } = new BrushCollection();
         public bool IsLogarithmic { get; set; }
         public int LogarithmBase { get; set; }
         public double MinimumValue { get; set; }

@@ -8,6 +8,8 @@ namespace Infragistics.Win.FormattedLinkLabel
 	public class UltraFormattedLinkLabel : Label
 	{
 		public TreatValueAs TreatValueAs { get; set; }
+		/// <summary>The name of the style set of the loaded style library the label takes its look from.</summary>
+		public string StyleSetName { get; set; }
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public Infragistics.Win.DefaultableBoolean UseOsThemes { get; set; }
 		private object value;

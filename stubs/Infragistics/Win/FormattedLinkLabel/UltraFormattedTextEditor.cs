@@ -8,6 +8,7 @@ namespace Infragistics.Win.FormattedLinkLabel
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public Infragistics.Win.DefaultableBoolean UseOsThemes { get; set; }
+		public bool ReadOnly { get; set; }
 		public Infragistics.Win.UltraWinScrollBar.ScrollBarDisplayStyle ScrollBarDisplayStyle { get; set; }
 		public new Appearance Appearance { get; set; } = new Appearance();
 		public object Value

@@ -5,5 +5,7 @@ namespace Infragistics.Win.Layout
 	{
 		None,
 		Both,
+		Horizontal,
+		Vertical,
 	}
 }

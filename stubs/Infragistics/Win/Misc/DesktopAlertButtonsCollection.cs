@@ -13,6 +13,12 @@ namespace Infragistics.Win.Misc
 		}
 
 		/// <summary>The button with the key, null if none.</summary>
+		public void AddRange(UltraDesktopAlertButton[] buttons)
+		{
+			foreach (UltraDesktopAlertButton button in buttons)
+				this.Add(button);
+		}
+
 		public UltraDesktopAlertButton this[string key]
 		{
 			get

@@ -12,5 +12,7 @@ namespace Infragistics.Win.Misc
 		Flat,
 		RoundedSoftFlat,
 		RoundedSoft,
+		Rounded4,
+		HeaderLine,
 	}
 }

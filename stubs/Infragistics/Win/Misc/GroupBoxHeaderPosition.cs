@@ -12,6 +12,7 @@ namespace Infragistics.Win.Misc
 		BottomInsideBorder,
 		BottomOnBorder,
 		BottomOutsideBorder,
-		TopInBorder
+		TopInBorder,
+		Top
 	}
 }

@@ -10,6 +10,10 @@ namespace Infragistics.Win.Misc
 		OneNote,
 		Office2010,
 		Window,
-		Office2000
+		Office2000,
+		WindowsVista,
+		Shell,
+		Rectangular,
+		OutlookGroup,
 	}
 }

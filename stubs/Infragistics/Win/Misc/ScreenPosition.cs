@@ -9,5 +9,6 @@ namespace Infragistics.Win.Misc
 		TopRight,
 		BottomLeft,
 		BottomRight,
+		Center,
 	}
 }

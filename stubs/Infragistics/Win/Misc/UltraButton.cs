@@ -9,9 +9,12 @@ namespace Infragistics.Win.Misc
         public Appearance HotTrackAppearance { get; set; } = new Appearance();
         public UIElementButtonStyle ButtonStyle { get; set; }
         public bool ShowFocusRect { get; set; } = true;
+        public IUIElementDrawFilter DrawFilter { get; set; }
         public bool UseAppStyling { get; set; } = true;
         public DefaultableBoolean UseHotTracking { get; set; }
         public DefaultableBoolean UseOsThemes { get; set; }
+        /// <summary>The application style's style set the button takes its look from.</summary>
+        public string StyleSetName { get; set; }
         public Appearance PressedAppearance { get; set; } = new Appearance();
         public bool ShowOutline { get; set; } = true;
         public System.Drawing.Color ImageTransparentColor { get; set; }

@@ -5,12 +5,16 @@ namespace Infragistics.Win.Misc
 	{
 		private Appearance appearance;
 
+		public UltraDesktopAlertButton()
+		{
+		}
+
 		public UltraDesktopAlertButton(string key)
 		{
 			this.Key = key;
 		}
 
-		public string Key { get; private set; }
+		public string Key { get; set; }
 		public string ToolTipText { get; set; }
 
 		public Appearance Appearance

@@ -12,6 +12,7 @@ namespace Infragistics.Win.Misc
 		public Image Image { get; set; }
 		public string Key { get; set; }
 		public object Data { get; set; }
+		public bool PinButtonVisible { get; set; }
 		public ScreenPosition ScreenPosition { get; set; }
 		public Point ScreenLocation { get; set; }
 		public Stream Sound { get; set; }

@@ -19,5 +19,9 @@ namespace Infragistics.Win.Misc
 		public void EndInit() { }
 		public bool UseMnemonic { get; set; } = true;
 		public bool UseAppStyling { get; set; } = true;
+		/// <summary>The name of the style set of the loaded style library the group box takes its look from.</summary>
+		public string StyleSetName { get; set; }
+		public bool WrapText { get; set; } = true;
+		public UIElementBorderStyle HeaderBorderStyle { get; set; }
 	}
 }

@@ -20,6 +20,9 @@ namespace Infragistics.Win.Misc
         public UIElementBorderStyle BorderStyleInner { get; set; }
         public Appearance HotTrackAppearance { get; set; } = new Appearance();
         public DefaultableBoolean UseHotTracking { get; set; }
+        public DefaultableBoolean UseOsThemes { get; set; }
+        /// <summary>The application style's style set the label takes its look from.</summary>
+        public string StyleSetName { get; set; }
 
         private IUIElementDrawFilter drawFilter;
         private IUIElementCreationFilter creationFilter;

@@ -6,6 +6,18 @@ namespace Infragistics.Win.Misc
     public class UltraSplitter : Splitter
     {
         public int RestoreExtent { get; set; }
+        /// <summary>Raised when a drag of the splitter ends (after the splitter moved).</summary>
+        public event SplitterDragCompletedEventHandler SplitterDragCompleted;
+
+        /// <summary>Raised when Collapsed changes.</summary>
+        public event System.EventHandler CollapsedChanged;
+
+        protected override void OnSplitterMoved(SplitterEventArgs sevent)
+        {
+            base.OnSplitterMoved(sevent);
+            if (this.SplitterDragCompleted != null)
+                this.SplitterDragCompleted(this, new SplitterDragCompletedEventArgs());
+        }
         public Appearance Appearance { get; set; } = new Appearance();
         public Appearance ButtonAppearance { get; set; } = new Appearance();
         public Appearance CollapsedButtonAppearance { get; set; } = new Appearance();
@@ -18,10 +30,13 @@ namespace Infragistics.Win.Misc
             get { return this.collapsed; }
             set
             {
+                bool changed = this.collapsed != value;
                 this.collapsed = value;
                 Control sized = this.SizedControl();
                 if (sized != null)
                     sized.Visible = !value;
+                if (changed && this.CollapsedChanged != null)
+                    this.CollapsedChanged(this, System.EventArgs.Empty);
             }
         }
         private bool collapsed;

@@ -21,7 +21,7 @@ namespace Infragistics.Win.Misc
 			container.Add(this);
 		}
 
-		public event EventHandler<ValidationErrorEventArgs> ValidationError;
+		public event ValidationErrorHandler ValidationError;
 
 		public ValidationTrigger ValidationTrigger { get; set; }
 		public Appearance ErrorAppearance { get; } = new Appearance();

@@ -101,7 +101,15 @@ namespace Infragistics.Win.UltraWinCalcManager
 					foreach (Infragistics.Win.UltraWinGrid.UltraGridRow row in grid.Rows)
 					{
 						bool resolved = true;
-						string expression = System.Text.RegularExpressions.Regex.Replace(column.Formula, @"\[([^\]/]+)\]", match =>
+						// [//name]: a named reference (or another value the manager knows), then [Key]: the row's cell.
+						string expression = System.Text.RegularExpressions.Regex.Replace(column.Formula, @"\[//([^\]]+)\]", match =>
+						{
+							string text;
+							if (!TryResolveReference(match.Groups[1].Value.Trim(), out text))
+								resolved = false;
+							return text ?? "0";
+						});
+						expression = System.Text.RegularExpressions.Regex.Replace(expression, @"\[([^\]/]+)\]", match =>
 						{
 							Infragistics.Win.UltraWinGrid.UltraGridColumn source = grid.DisplayLayout.Bands[0].Columns[match.Groups[1].Value.Trim()];
 							object value = source == null ? null : row.Cells[source].Value;
@@ -114,15 +122,7 @@ namespace Infragistics.Win.UltraWinCalcManager
 						});
 						if (!resolved)
 							continue;
-						object result;
-						try
-						{
-							result = ClosedXML.Excel.XLWorkbook.EvaluateExpr(expression);
-						}
-						catch (Exception)
-						{
-							continue;
-						}
+						object result = Evaluate(expression);
 						if (!(result is double))
 							continue;
 						object current = row.Cells[column].Value;
@@ -180,10 +180,10 @@ namespace Infragistics.Win.UltraWinCalcManager
 				bool resolved = true;
 				string expression = System.Text.RegularExpressions.Regex.Replace(pair.Value.Formula, @"\[//([^\]]+)\]", match =>
 				{
-					double number;
-					if (!TryGetNumber(match.Groups[1].Value.Trim(), out number))
+					string text;
+					if (!TryResolveReference(match.Groups[1].Value.Trim(), out text))
 						resolved = false;
-					return number.ToString("R", System.Globalization.CultureInfo.InvariantCulture);
+					return text ?? "0";
 				});
 				if (!resolved)
 					continue;
@@ -192,16 +192,8 @@ namespace Infragistics.Win.UltraWinCalcManager
 				expression = System.Text.RegularExpressions.Regex.Replace(expression, @"(?<=[A-Za-z_])\s+\(", "(");
 				if (!EvaluateUserDefinedFunctions(ref expression))
 					continue;
-				object result;
-				try
-				{
-					result = ClosedXML.Excel.XLWorkbook.EvaluateExpr(expression);
-				}
-				catch (Exception)
-				{
-					continue;
-				}
-				if (result == null || result is ClosedXML.Excel.XLError)
+				object result = Evaluate(expression);
+				if (result == null)
 					continue;
 				FormatValueEventArgs args = new FormatValueEventArgs(pair.Key, new Infragistics.Win.CalcEngine.UltraCalcValue(result), Convert.ToString(result, System.Globalization.CultureInfo.CurrentCulture));
 				OnFormatValue(args);
@@ -250,6 +242,110 @@ namespace Infragistics.Win.UltraWinCalcManager
 				expression = expression.Substring(0, match.Index) + result.ToDouble().ToString("R", System.Globalization.CultureInfo.InvariantCulture) + expression.Substring(match.Index + match.Length);
 			}
 			return false;
+		}
+
+		/// <summary>The expression's value by ClosedXML (a number, text or boolean), or null for an error, a blank or an expression it cannot read.</summary>
+		private static object Evaluate(string expression)
+		{
+			ClosedXML.Excel.XLCellValue value;
+			try
+			{
+				value = ClosedXML.Excel.XLWorkbook.EvaluateExpr(expression);
+			}
+			catch (Exception)
+			{
+				return null;
+			}
+			if (value.IsNumber)
+				return value.GetNumber();
+			if (value.IsText)
+				return value.GetText();
+			if (value.IsBoolean)
+				return value.GetBoolean();
+			return null;
+		}
+
+		private NamedReferencesCollection namedReferences;
+
+		/// <summary>The named values that formulas read as [//Key].</summary>
+		public NamedReferencesCollection NamedReferences
+		{
+			get { return this.namedReferences ?? (this.namedReferences = new NamedReferencesCollection(this)); }
+		}
+
+		private int namedReferenceDepth;
+
+		/// <summary>The value of the named reference's formula (its references resolved, evaluated by ClosedXML), or null.</summary>
+		internal object EvaluateNamedReference(NamedReference reference)
+		{
+			if (string.IsNullOrWhiteSpace(reference.Formula) || this.namedReferenceDepth > 20)
+				return null;
+			this.namedReferenceDepth++;
+			try
+			{
+				bool resolved = true;
+				string expression = System.Text.RegularExpressions.Regex.Replace(reference.Formula, @"\[//([^\]]+)\]", match =>
+				{
+					string text;
+					if (!TryResolveReference(match.Groups[1].Value.Trim(), out text))
+						resolved = false;
+					return text ?? "0";
+				});
+				return resolved ? Evaluate(expression) : null;
+			}
+			finally
+			{
+				this.namedReferenceDepth--;
+			}
+		}
+
+		/// <summary>
+		/// The text a reference [//...] stands for in a formula: a named reference's number; a grid's
+		/// column over all rows, "grid/band/column(*)", as the list of its numbers ("1,2,3", for functions
+		/// such as sum, average, max and min); or the number a control with a formula holds.
+		/// </summary>
+		private bool TryResolveReference(string reference, out string text)
+		{
+			text = null;
+			NamedReference named = this.namedReferences == null ? null : this.namedReferences[reference];
+			if (named != null)
+			{
+				object value = this.EvaluateNamedReference(named);
+				if (!(value is double))
+					return false;
+				text = ((double)value).ToString("R", System.Globalization.CultureInfo.InvariantCulture);
+				return true;
+			}
+			System.Text.RegularExpressions.Match range = System.Text.RegularExpressions.Regex.Match(reference, @"^([^/]+)/([^/]+)/([^/(]+)\(\*\)$");
+			if (range.Success)
+			{
+				foreach (Infragistics.Win.UltraWinGrid.UltraGrid grid in this.grids)
+				{
+					if (grid.Name != range.Groups[1].Value || grid.DataSource == null || grid.DisplayLayout.Bands.Count == 0)
+						continue;
+					Infragistics.Win.UltraWinGrid.UltraGridBand band = grid.DisplayLayout.Bands[0];
+					Infragistics.Win.UltraWinGrid.UltraGridColumn column = band.Columns[range.Groups[3].Value];
+					if (column == null || !string.Equals(band.Key, range.Groups[2].Value, StringComparison.OrdinalIgnoreCase))
+						return false;
+					System.Collections.Generic.List<string> numbers = new System.Collections.Generic.List<string>();
+					foreach (Infragistics.Win.UltraWinGrid.UltraGridRow row in grid.Rows)
+					{
+						object value = row.Cells[column].Value;
+						if (value is IConvertible && !(value is string) && !(value is bool) && !(value is DBNull))
+							numbers.Add(Convert.ToDouble(value, System.Globalization.CultureInfo.InvariantCulture).ToString("R", System.Globalization.CultureInfo.InvariantCulture));
+					}
+					if (numbers.Count == 0)
+						return false;
+					text = string.Join(",", numbers);
+					return true;
+				}
+				return false;
+			}
+			double number;
+			if (!TryGetNumber(reference, out number))
+				return false;
+			text = number.ToString("R", System.Globalization.CultureInfo.InvariantCulture);
+			return true;
 		}
 
 		private bool TryGetNumber(string reference, out double number)

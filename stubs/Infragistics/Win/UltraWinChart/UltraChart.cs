@@ -25,6 +25,9 @@ namespace Infragistics.Win.UltraWinChart
 		private BorderAppearance border = new BorderAppearance();
 		private ColorAppearance colorModel = new ColorAppearance();
 		private EffectsAppearance effects = new EffectsAppearance();
+
+		/// <summary>The settings of a tree map chart.</summary>
+		public TreeMapChartAppearance TreeMapChart { get; set; } = new TreeMapChartAppearance();
 		private LegendAppearance legend = new LegendAppearance();
 		private TitleAppearance titleTop = new TitleAppearance();
 		private TitleAppearance titleBottom = new TitleAppearance();

@@ -15,6 +15,10 @@ namespace Infragistics.Win.UltraWinDock
 		{
 		}
 
+		public DockableControlPane() : base(Guid.NewGuid())
+		{
+		}
+
 		public DockableControlPane(Control control) : base(Guid.NewGuid())
 		{
 			this.Control = control;
@@ -22,6 +26,7 @@ namespace Infragistics.Win.UltraWinDock
 
 		public Control Control { get; set; }
 		public Rectangle OriginalControlBounds { get; set; }
+		public Size MinimumSize { get; set; }
 		public Size FlyoutSize { get; set; }
 		public Icon MdiChildIcon { get; set; }
 

@@ -15,6 +15,10 @@ namespace Infragistics.Win.UltraWinDock
 		{
 		}
 
+		public DockableGroupPane() : this(Guid.NewGuid())
+		{
+		}
+
 		internal DockableGroupPane(Guid id) : base(id)
 		{
 			this.panes = new DockablePanesCollection(this);

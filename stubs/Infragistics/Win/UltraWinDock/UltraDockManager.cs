@@ -174,6 +174,18 @@ namespace Infragistics.Win.UltraWinDock
 			get { return this.activePane; }
 		}
 
+		public bool CompressUnpinnedTabs { get; set; }
+
+		/// <summary>Kept (the stand-in's captions have no menu button).</summary>
+		public DefaultableBoolean ShowMenuButton { get; set; }
+		public Infragistics.Win.UltraWinTabs.TabStyle UnpinnedTabStyle { get; set; }
+
+		/// <summary>The control pane that shows the control (null for none).</summary>
+		public DockableControlPane PaneFromControl(Control control)
+		{
+			return this.ControlPanes.Cast<DockableControlPane>().FirstOrDefault(p => p.Control == control);
+		}
+
 		/// <summary>The control panes of every dock area, area by area.</summary>
 		public DockableControlPanesCollection ControlPanes
 		{

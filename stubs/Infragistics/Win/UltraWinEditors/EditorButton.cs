@@ -6,5 +6,19 @@ namespace Infragistics.Win.UltraWinEditors
 		public UIElementButtonStyle ButtonStyle { get; set; }
 		public Appearance Appearance { get; set; }
 		public int Width { get; set; }
+		public EditorButton()
+		{
+		}
+		public EditorButton(string key)
+		{
+			this.Key = key;
+		}
+
+		/// <summary>Clicks the button: the control it belongs to raises EditorButtonClick.</summary>
+		public virtual void PerformClick()
+		{
+			if (this.Owner != null)
+				this.Owner.OnEditorButtonClick(new EditorButtonEventArgs { Button = this });
+		}
 	}
 }

@@ -3,8 +3,15 @@ using System;
 
 namespace Infragistics.Win.UltraWinEditors
 {
-	public class EditorButtonBase
+	public class EditorButtonBase : Infragistics.Shared.KeyedSubObjectBase
 	{
-		public string Key { get; set; }
+		/// <summary>The control the button belongs to (set when it is added to the control's ButtonsLeft or ButtonsRight).</summary>
+		internal IEditorButtonOwner Owner { get; set; }
+
+		/// <summary>The editor of the control the button belongs to (null before it belongs to one).</summary>
+		public EmbeddableEditorBase Editor
+		{
+			get { return this.Owner != null ? this.Owner.ButtonEditor : null; }
+		}
 	}
 }

@@ -5,5 +5,55 @@ namespace Infragistics.Win.UltraWinEditors
 {
 	public class EditorButtonsCollection : Collection<EditorButtonBase>
 	{
+		private IEditorButtonOwner owner;
+
+		/// <summary>The control the buttons belong to: its editor and its button events.</summary>
+		internal IEditorButtonOwner Owner
+		{
+			get { return this.owner; }
+			set
+			{
+				this.owner = value;
+				foreach (EditorButtonBase button in this)
+					button.Owner = value;
+			}
+		}
+
+		/// <summary>The button of the key (null when there is none).</summary>
+		public EditorButtonBase this[string key]
+		{
+			get
+			{
+				foreach (EditorButtonBase button in this)
+					if (button.Key == key)
+						return button;
+				return null;
+			}
+		}
+
+		public void AddRange(EditorButtonBase[] buttons)
+		{
+			foreach (EditorButtonBase button in buttons)
+				this.Add(button);
+		}
+
+		protected override void InsertItem(int index, EditorButtonBase item)
+		{
+			base.InsertItem(index, item);
+			if (item != null)
+				item.Owner = this.owner;
+		}
+
+		/// <summary>Closes the dropped-down buttons of the collections.</summary>
+		internal static void CloseDropDowns(params EditorButtonsCollection[] collections)
+		{
+			foreach (EditorButtonsCollection buttons in collections)
+				foreach (EditorButtonBase button in buttons)
+				{
+					DropDownEditorButton dropDown = button as DropDownEditorButton;
+					if (dropDown != null && dropDown.IsDroppedDown)
+						dropDown.CloseUp();
+				}
+		}
 	}
 }

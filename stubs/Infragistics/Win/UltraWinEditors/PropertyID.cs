@@ -5,6 +5,7 @@ namespace Infragistics.Win.UltraWinEditors
 	{
 		CheckedListSettings,
 		CheckBoxStyle,
-		CheckedListSettingsCheckBoxAlignment
+		CheckedListSettingsCheckBoxAlignment,
+		CheckBoxAlignment = CheckedListSettingsCheckBoxAlignment
 	}
 }

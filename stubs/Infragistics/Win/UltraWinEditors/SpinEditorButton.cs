@@ -11,5 +11,20 @@ namespace Infragistics.Win.UltraWinEditors
 		public bool AccelerationEnabled { get; set; }
 		public int AccelerationThreshold { get; set; }
 		public SpinButtonTypes SpinButtonType { get; set; }
+		public Infragistics.Win.SpinButtonTypes SpinButtonTypes { get; set; }
+		public SpinEditorButton()
+		{
+		}
+		public SpinEditorButton(string key)
+		{
+			this.Key = key;
+		}
+
+		/// <summary>Clicks one of the spin arrows: the control it belongs to raises EditorSpinButtonClick.</summary>
+		public void PerformClick(SpinButtonItem item)
+		{
+			if (this.Owner != null)
+				this.Owner.OnEditorSpinButtonClick(new SpinButtonClickEventArgs { Button = this, ButtonType = item });
+		}
 	}
 }

@@ -11,6 +11,10 @@ namespace Infragistics.Win.UltraWinEditors
 		MouseDrag,
 		Keyboard,
 		Code,
-		MouseClick = MouseClickOnTrack
+		MouseClick = MouseClickOnTrack,
+		// The names 390's C# sample uses: a step up or down (button or key), and a move by the mouse.
+		DirectionUp = IncrementButton,
+		DirectionDown = DecrementButton,
+		DraggedByUser = MouseClickOnTrack
 	}
 }

@@ -7,5 +7,7 @@ namespace Infragistics.Win.UltraWinEditors
         WindowsXP,
         Slider,
         VS2012,
+        VisualStudio,
+        Office2007,
     }
 }

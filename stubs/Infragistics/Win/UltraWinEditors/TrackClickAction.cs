@@ -10,6 +10,7 @@ namespace Infragistics.Win.UltraWinEditors
 		SnapToMouse,
 		JumpTo,
 		MoveToMousePosition,
-		MoveToPosition
+		MoveToPosition,
+		SnapToThumb
 	}
 }

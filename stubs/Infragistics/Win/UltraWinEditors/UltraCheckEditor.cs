@@ -42,6 +42,19 @@ namespace Infragistics.Win.UltraWinEditors
         public System.Drawing.Color BackColorInternal { get; set; }
         public bool UseMnemonics { get; set; } = true;
 
+        /// <summary>The check state as a value: true or false, DBNull when indeterminate; a non-boolean value sets the indeterminate state.</summary>
+        public object CheckedValue
+        {
+            get { return this.CheckState == CheckState.Indeterminate ? (object)System.DBNull.Value : this.Checked; }
+            set
+            {
+                if (value is bool)
+                    this.Checked = (bool)value;
+                else
+                    this.CheckState = CheckState.Indeterminate;
+            }
+        }
+
         /// <summary>Raised when the check state changes.</summary>
         public event System.EventHandler CheckedValueChanged;
 

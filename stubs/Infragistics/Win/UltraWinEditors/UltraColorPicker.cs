@@ -6,8 +6,16 @@ using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinEditors
 {
-    public class UltraColorPicker : Control, ISupportInitialize
+    public class UltraColorPicker : Control, ISupportInitialize, IProvidesEmbeddableEditor
     {
+		private EditorWithText embeddableEditor;
+
+		/// <summary>The control's editor (a text editor), for a tree or grid that embeds it.</summary>
+		EmbeddableEditorBase IProvidesEmbeddableEditor.Editor
+		{
+			get { return this.embeddableEditor ?? (this.embeddableEditor = new EditorWithText()); }
+		}
+
         public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
         public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
         public EmbeddableElementDisplayStyle DisplayStyle { get; set; }

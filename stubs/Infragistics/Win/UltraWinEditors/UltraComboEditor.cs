@@ -10,13 +10,20 @@ namespace Infragistics.Win.UltraWinEditors
 	/// The items are value list items; picking one (by index, value, text or from the drop-down) selects it and
 	/// raises ValueChanged and SelectionChanged. A data source fills the items with its elements.
 	/// </summary>
-	public class UltraComboEditor : ComboBox, ISupportInitialize
+	public class UltraComboEditor : ComboBox, ISupportInitialize, EditorButtonControlBase, IEditorButtonOwner, IProvidesEmbeddableEditor
 	{
+		/// <summary>The control's editor, for a tree or grid that embeds it.</summary>
+		EmbeddableEditorBase IProvidesEmbeddableEditor.Editor
+		{
+			get { return this.Editor; }
+		}
+
 		public TextRenderingMode TextRenderingMode { get; set; }
 		private readonly ValueListItemsCollection items = new ValueListItemsCollection();
 
 		public UltraComboEditor()
 		{
+			this.OwnButtons();
 			this.items.ValueListProvider = () => this.ValueList;
 		}
 		private int selectedIndex = -1;
@@ -65,7 +72,7 @@ namespace Infragistics.Win.UltraWinEditors
 			}
 		}
 
-		public event EventHandler<Infragistics.Win.PropertyChangedEventArgs> PropertyChanged;
+		public event Infragistics.Win.PropertyChangedEventHandler PropertyChanged;
 
 		protected virtual void OnPropertyChanged(Infragistics.Win.PropertyChangedEventArgs e)
 		{
@@ -97,6 +104,26 @@ namespace Infragistics.Win.UltraWinEditors
 
 		public bool ShowOverflowIndicator { get; set; }
 		public bool LimitToList { get; set; }
+
+		public delegate void ItemNotInListEventHandler(object sender, ValidationErrorEventArgs e);
+
+		/// <summary>Raised as the editor validates, where the list limits the value and no item shows the text entered.</summary>
+		public event ItemNotInListEventHandler ItemNotInList;
+
+		/// <summary>Where the list limits the value, text that no item shows raises ItemNotInList (with the value of the selected item)
+		/// before the Validating event.</summary>
+		protected override void OnValidating(CancelEventArgs e)
+		{
+			if (this.LimitToList && this.ItemNotInList != null && !string.IsNullOrEmpty(this.Text))
+			{
+				bool inList = false;
+				foreach (ValueListItem item in this.items)
+					inList |= string.Equals(item.DisplayText, this.Text, StringComparison.CurrentCultureIgnoreCase);
+				if (!inList)
+					this.ItemNotInList(this, new ValidationErrorEventArgs { Control = this, InvalidText = this.Text, LastValidValue = this.Value });
+			}
+			base.OnValidating(e);
+		}
 
 		/// <summary>The checked items, in list order.</summary>
 		public System.Collections.Generic.IList<ValueListItem> CheckedItems
@@ -362,6 +389,61 @@ namespace Infragistics.Win.UltraWinEditors
 		{
 			if (this.dataSource != null && this.items.Count == 0)
 				this.DataSource = this.dataSource;
+		}
+
+		// Editor buttons: the buttons of ButtonsLeft and ButtonsRight act on the control's editor and raise the control's button events.
+		public event EventHandler<EditorButtonEventArgs> EditorButtonClick;
+		public event EventHandler<BeforeEditorButtonDropDownEventArgs> BeforeEditorButtonDropDown;
+		public event EventHandler<EditorButtonEventArgs> AfterEditorButtonCloseUp;
+		public event UIElementEventHandler MouseEnterElement;
+		public event UIElementEventHandler MouseLeaveElement;
+
+		EmbeddableEditorBase IEditorButtonOwner.ButtonEditor
+		{
+			get { return this.EditorOfButtons; }
+		}
+
+		void IEditorButtonOwner.OnEditorButtonClick(EditorButtonEventArgs e)
+		{
+			if (this.EditorButtonClick != null)
+				this.EditorButtonClick(this, e);
+		}
+
+		void IEditorButtonOwner.OnEditorSpinButtonClick(SpinButtonClickEventArgs e)
+		{
+			if (this.EditorSpinButtonClick != null)
+				this.EditorSpinButtonClick(this, e);
+		}
+
+		bool IEditorButtonOwner.OnBeforeEditorButtonDropDown(BeforeEditorButtonDropDownEventArgs e)
+		{
+			if (this.BeforeEditorButtonDropDown != null)
+				this.BeforeEditorButtonDropDown(this, e);
+			return e.Cancel;
+		}
+
+		void IEditorButtonOwner.OnAfterEditorButtonCloseUp(EditorButtonEventArgs e)
+		{
+			if (this.AfterEditorButtonCloseUp != null)
+				this.AfterEditorButtonCloseUp(this, e);
+		}
+
+		/// <summary>Closes the drop-downs of the control's dropped-down buttons.</summary>
+		public void CloseEditorButtonDropDowns()
+		{
+			EditorButtonsCollection.CloseDropDowns(this.ButtonsLeft, this.ButtonsRight);
+		}
+
+		private void OwnButtons()
+		{
+			this.ButtonsLeft.Owner = this;
+			this.ButtonsRight.Owner = this;
+		}
+
+		/// <summary>The editor the control's buttons act on (the combo's editor).</summary>
+		internal virtual EmbeddableEditorBase EditorOfButtons
+		{
+			get { return this.Editor; }
 		}
 	}
 }

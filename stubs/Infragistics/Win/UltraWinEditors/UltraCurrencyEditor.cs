@@ -1,10 +1,11 @@
 // Stand-in for the vendor control library (not its code): an editor for currency amounts (a plain text box).
 using System.ComponentModel;
 using System.Windows.Forms;
+using System;
 
 namespace Infragistics.Win.UltraWinEditors
 {
-	public class UltraCurrencyEditor : TextBox, ISupportInitialize
+	public class UltraCurrencyEditor : TextBox, ISupportInitialize, EditorButtonControlBase, IEditorButtonOwner
 	{
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
@@ -46,6 +47,77 @@ namespace Infragistics.Win.UltraWinEditors
 
 		void ISupportInitialize.EndInit()
 		{
+		}
+
+		// Editor buttons: the buttons of ButtonsLeft and ButtonsRight act on the control's editor and raise the control's button events.
+		public event EventHandler<EditorButtonEventArgs> EditorButtonClick;
+		public event EventHandler<SpinButtonClickEventArgs> EditorSpinButtonClick;
+		public event EventHandler<BeforeEditorButtonDropDownEventArgs> BeforeEditorButtonDropDown;
+		public event EventHandler<EditorButtonEventArgs> AfterEditorButtonCloseUp;
+		public event UIElementEventHandler MouseEnterElement;
+		public event UIElementEventHandler MouseLeaveElement;
+
+		EmbeddableEditorBase IEditorButtonOwner.ButtonEditor
+		{
+			get { return this.MaskEditor; }
+		}
+
+		void IEditorButtonOwner.OnEditorButtonClick(EditorButtonEventArgs e)
+		{
+			if (this.EditorButtonClick != null)
+				this.EditorButtonClick(this, e);
+		}
+
+		void IEditorButtonOwner.OnEditorSpinButtonClick(SpinButtonClickEventArgs e)
+		{
+			if (this.EditorSpinButtonClick != null)
+				this.EditorSpinButtonClick(this, e);
+		}
+
+		bool IEditorButtonOwner.OnBeforeEditorButtonDropDown(BeforeEditorButtonDropDownEventArgs e)
+		{
+			if (this.BeforeEditorButtonDropDown != null)
+				this.BeforeEditorButtonDropDown(this, e);
+			return e.Cancel;
+		}
+
+		void IEditorButtonOwner.OnAfterEditorButtonCloseUp(EditorButtonEventArgs e)
+		{
+			if (this.AfterEditorButtonCloseUp != null)
+				this.AfterEditorButtonCloseUp(this, e);
+		}
+
+		/// <summary>Closes the drop-downs of the control's dropped-down buttons.</summary>
+		public void CloseEditorButtonDropDowns()
+		{
+			EditorButtonsCollection.CloseDropDowns(this.ButtonsLeft, this.ButtonsRight);
+		}
+
+		private void OwnButtons()
+		{
+			this.ButtonsLeft.Owner = this;
+			this.ButtonsRight.Owner = this;
+		}
+
+		private EditorWithMask maskEditor;
+
+		/// <summary>The control's editor: its value is the amount.</summary>
+		private EditorWithMask MaskEditor
+		{
+			get
+			{
+				if (this.maskEditor == null)
+				{
+					this.maskEditor = new EditorWithMask();
+					this.maskEditor.Host(this, () => this.Value, v => this.Value = v == null || v is System.DBNull ? 0m : System.Convert.ToDecimal(v));
+				}
+				return this.maskEditor;
+			}
+		}
+
+		public UltraCurrencyEditor()
+		{
+			this.OwnButtons();
 		}
 	}
 }

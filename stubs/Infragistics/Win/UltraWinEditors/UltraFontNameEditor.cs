@@ -10,5 +10,23 @@ namespace Infragistics.Win.UltraWinEditors
 			foreach (FontFamily family in FontFamily.Families)
 				this.Items.Add(family.Name, family.Name);
 		}
+
+		private FontNameEditor fontNameEditor;
+
+		/// <summary>The editor the buttons act on: a font name editor whose list holds the control's font names.</summary>
+		internal override EmbeddableEditorBase EditorOfButtons
+		{
+			get
+			{
+				if (this.fontNameEditor == null)
+				{
+					this.fontNameEditor = new FontNameEditor();
+					this.fontNameEditor.Host(this, () => this.Value, v => this.Value = v);
+					foreach (ValueListItem item in this.Items)
+						this.fontNameEditor.ValueList.ValueListItems.Add(item.DataValue, item.DisplayText);
+				}
+				return this.fontNameEditor;
+			}
+		}
 	}
 }

@@ -6,7 +6,7 @@ using System.Windows.Forms;
 namespace Infragistics.Win.UltraWinEditors
 {
 	/// <summary>Value, MinValue and MaxValue are the up-down's value and limits; a value change raises ValueChanged.</summary>
-	public class UltraNumericEditor : NumericUpDown, ISupportInitialize
+	public class UltraNumericEditor : NumericUpDown, ISupportInitialize, EditorButtonControlBase, IEditorButtonOwner
 	{
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
@@ -21,24 +21,28 @@ namespace Infragistics.Win.UltraWinEditors
 		private decimal maxValue = 100;
 		private NumericType numericType;
 
+		public string FormatString { get; set; }
+		public System.Drawing.Color ImageTransparentColor { get; set; }
+
 		public UltraNumericEditor()
 		{
+			this.OwnButtons();
 			// The limits are MinValue and MaxValue; a value outside them is kept as set.
 			this.Minimum = decimal.MinValue;
 			this.Maximum = decimal.MaxValue;
 		}
 
-		/// <summary>The lowest value the spin buttons reach; setting it leaves Value as it is.</summary>
+		/// <summary>The lowest value the spin buttons reach; setting it leaves Value as it is. A Double editor gives it as a double.</summary>
 		public object MinValue
 		{
-			get { return this.minValue; }
+			get { return this.NumericType == NumericType.Double ? (object)decimal.ToDouble(this.minValue) : this.minValue; }
 			set { this.minValue = Convert.ToDecimal(value); }
 		}
 
-		/// <summary>The highest value the spin buttons reach; setting it leaves Value as it is.</summary>
+		/// <summary>The highest value the spin buttons reach; setting it leaves Value as it is. A Double editor gives it as a double.</summary>
 		public object MaxValue
 		{
-			get { return this.maxValue; }
+			get { return this.NumericType == NumericType.Double ? (object)decimal.ToDouble(this.maxValue) : this.maxValue; }
 			set { this.maxValue = Convert.ToDecimal(value); }
 		}
 
@@ -94,6 +98,73 @@ namespace Infragistics.Win.UltraWinEditors
 
 		void ISupportInitialize.EndInit()
 		{
+		}
+
+		// Editor buttons: the buttons of ButtonsLeft and ButtonsRight act on the control's editor and raise the control's button events.
+		public event EventHandler<EditorButtonEventArgs> EditorButtonClick;
+		public event EventHandler<SpinButtonClickEventArgs> EditorSpinButtonClick;
+		public event EventHandler<BeforeEditorButtonDropDownEventArgs> BeforeEditorButtonDropDown;
+		public event EventHandler<EditorButtonEventArgs> AfterEditorButtonCloseUp;
+		public event UIElementEventHandler MouseEnterElement;
+		public event UIElementEventHandler MouseLeaveElement;
+		public DefaultableBoolean UseOsThemes { get; set; }
+
+		EmbeddableEditorBase IEditorButtonOwner.ButtonEditor
+		{
+			get { return this.MaskEditor; }
+		}
+
+		void IEditorButtonOwner.OnEditorButtonClick(EditorButtonEventArgs e)
+		{
+			if (this.EditorButtonClick != null)
+				this.EditorButtonClick(this, e);
+		}
+
+		void IEditorButtonOwner.OnEditorSpinButtonClick(SpinButtonClickEventArgs e)
+		{
+			if (this.EditorSpinButtonClick != null)
+				this.EditorSpinButtonClick(this, e);
+		}
+
+		bool IEditorButtonOwner.OnBeforeEditorButtonDropDown(BeforeEditorButtonDropDownEventArgs e)
+		{
+			if (this.BeforeEditorButtonDropDown != null)
+				this.BeforeEditorButtonDropDown(this, e);
+			return e.Cancel;
+		}
+
+		void IEditorButtonOwner.OnAfterEditorButtonCloseUp(EditorButtonEventArgs e)
+		{
+			if (this.AfterEditorButtonCloseUp != null)
+				this.AfterEditorButtonCloseUp(this, e);
+		}
+
+		/// <summary>Closes the drop-downs of the control's dropped-down buttons.</summary>
+		public void CloseEditorButtonDropDowns()
+		{
+			EditorButtonsCollection.CloseDropDowns(this.ButtonsLeft, this.ButtonsRight);
+		}
+
+		private void OwnButtons()
+		{
+			this.ButtonsLeft.Owner = this;
+			this.ButtonsRight.Owner = this;
+		}
+
+		private EditorWithMask maskEditor;
+
+		/// <summary>The control's editor: its value is the number.</summary>
+		private EditorWithMask MaskEditor
+		{
+			get
+			{
+				if (this.maskEditor == null)
+				{
+					this.maskEditor = new EditorWithMask();
+					this.maskEditor.Host(this, () => this.Value, v => this.Value = v);
+				}
+				return this.maskEditor;
+			}
 		}
 	}
 }

@@ -178,5 +178,8 @@ namespace Infragistics.Win.UltraWinEditors
                     return;
                 }
         }
-    }
+            /// <summary>A value list over the set's items.</summary>
+        public ValueList ValueList { get { return this.valueList ?? (this.valueList = new ValueList(this.items) { OptionSet = this }); } }
+        private ValueList valueList;
+	}
 }

@@ -7,6 +7,9 @@ namespace Infragistics.Win.UltraWinEditors
 	public class UltraPictureBox : PictureBox
 	{
 		private object image;
+		public bool MaintainAspectRatio { get; set; }
+		/// <summary>The space between the border and the image (kept as set).</summary>
+		public new Size Padding { get; set; }
 
 		public new object Image
 		{
@@ -19,6 +22,7 @@ namespace Infragistics.Win.UltraWinEditors
 		}
 
 		public Color BorderShadowColor { get; set; }
+		public bool UseAppStyling { get; set; } = true;
 
 		private Appearance appearance;
 

@@ -5,13 +5,13 @@ using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinEditors
 {
-	public class UltraTextEditor : TextBox, ISupportInitialize
+	public class UltraTextEditor : TextBox, ISupportInitialize, EditorButtonControlBase, IEditorButtonOwner
 	{
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public event EventHandler ValueChanged;
 
 		/// <summary>Raised when one of the editor's buttons (ButtonsLeft, ButtonsRight) is clicked.</summary>
-		public event EventHandler<EditorButtonEventArgs> EditorButtonClick;
+		public event EditorButtonEventHandler EditorButtonClick;
 
 		protected virtual void OnEditorButtonClick(EditorButtonEventArgs e)
 		{
@@ -35,6 +35,7 @@ namespace Infragistics.Win.UltraWinEditors
 
 		public Appearance Appearance { get; set; } = new Appearance();
 		public new UIElementBorderStyle BorderStyle { get; set; }
+		public bool UseAppStyling { get; set; } = true;
 		public TextRenderingMode TextRenderingMode { get; set; }
 		public DefaultableBoolean UseOsThemes { get; set; }
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
@@ -71,6 +72,60 @@ namespace Infragistics.Win.UltraWinEditors
 
 		public void EndInit()
 		{
+		}
+
+		// Editor buttons: the buttons of ButtonsLeft and ButtonsRight act on the control's editor and raise the control's button events.
+		public event EventHandler<SpinButtonClickEventArgs> EditorSpinButtonClick;
+		public event EventHandler<BeforeEditorButtonDropDownEventArgs> BeforeEditorButtonDropDown;
+		public event EventHandler<EditorButtonEventArgs> AfterEditorButtonCloseUp;
+		public event UIElementEventHandler MouseEnterElement;
+		public event UIElementEventHandler MouseLeaveElement;
+
+		EmbeddableEditorBase IEditorButtonOwner.ButtonEditor
+		{
+			get { return this.Editor; }
+		}
+
+		void IEditorButtonOwner.OnEditorButtonClick(EditorButtonEventArgs e)
+		{
+			if (this.EditorButtonClick != null)
+				this.EditorButtonClick(this, e);
+		}
+
+		void IEditorButtonOwner.OnEditorSpinButtonClick(SpinButtonClickEventArgs e)
+		{
+			if (this.EditorSpinButtonClick != null)
+				this.EditorSpinButtonClick(this, e);
+		}
+
+		bool IEditorButtonOwner.OnBeforeEditorButtonDropDown(BeforeEditorButtonDropDownEventArgs e)
+		{
+			if (this.BeforeEditorButtonDropDown != null)
+				this.BeforeEditorButtonDropDown(this, e);
+			return e.Cancel;
+		}
+
+		void IEditorButtonOwner.OnAfterEditorButtonCloseUp(EditorButtonEventArgs e)
+		{
+			if (this.AfterEditorButtonCloseUp != null)
+				this.AfterEditorButtonCloseUp(this, e);
+		}
+
+		/// <summary>Closes the drop-downs of the control's dropped-down buttons.</summary>
+		public void CloseEditorButtonDropDowns()
+		{
+			EditorButtonsCollection.CloseDropDowns(this.ButtonsLeft, this.ButtonsRight);
+		}
+
+		private void OwnButtons()
+		{
+			this.ButtonsLeft.Owner = this;
+			this.ButtonsRight.Owner = this;
+		}
+
+		public UltraTextEditor()
+		{
+			this.OwnButtons();
 		}
 	}
 }

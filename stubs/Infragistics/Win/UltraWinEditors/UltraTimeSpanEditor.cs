@@ -18,8 +18,35 @@ namespace Infragistics.Win.UltraWinEditors
 			get { return this.timeSpan; }
 			set
 			{
+				bool changed = this.timeSpan != value;
 				this.timeSpan = value;
 				this.Text = value.ToString();
+				if (changed && this.ValueChanged != null)
+					this.ValueChanged(this, EventArgs.Empty);
+			}
+		}
+
+		public event EventHandler ValueChanged;
+		public event Infragistics.Win.BeforeExitEditModeEventHandler BeforeExitEditMode;
+		public TimeSpan MinValue { get; set; } = TimeSpan.MinValue;
+		public TimeSpan MaxValue { get; set; } = TimeSpan.MaxValue;
+		public new Infragistics.Win.UIElementBorderStyle BorderStyle { get; set; }
+		public Infragistics.Win.DefaultableBoolean UseOsThemes { get; set; }
+		public Infragistics.Win.EmbeddableElementDisplayStyle DisplayStyle { get; set; }
+		public Infragistics.Win.ButtonAlignment SpinButtonAlignment { get; set; }
+		public bool SpinButtonVisible { get; set; }
+		/// <summary>The editor's format settings object (shown in a property grid); a plain object here.</summary>
+		public object FormatInfo { get; } = new object();
+
+		/// <summary>Leaving the box raises BeforeExitEditMode; a cancel keeps the focus.</summary>
+		protected override void OnValidating(CancelEventArgs e)
+		{
+			base.OnValidating(e);
+			if (this.BeforeExitEditMode != null)
+			{
+				var args = new Infragistics.Win.BeforeExitEditModeEventArgs();
+				this.BeforeExitEditMode(this, args);
+				e.Cancel = args.Cancel;
 			}
 		}
 

@@ -14,11 +14,14 @@ namespace Infragistics.Win.UltraWinEditors
 
 		public UltraTimeZoneEditor()
 		{
-			this.DropDownStyle = ComboBoxStyle.DropDownList;
+			base.DropDownStyle = ComboBoxStyle.DropDownList;
 			foreach (TimeZoneInfo zone in this.editor.TimeZones)
 				this.Items.Add(zone);
 			this.SelectedItem = this.editor.Local;
 		}
+
+		/// <summary>The editor's drop-down style (kept; the list stays a drop-down list).</summary>
+		public new Infragistics.Win.DropDownStyle DropDownStyle { get; set; }
 
 		/// <summary>Raised when another time zone is chosen.</summary>
 		public event EventHandler SelectionChanged;

@@ -12,6 +12,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		ControlContainer,
 		Office2007,
 		SlimHeader,
-		Outlook
+		Outlook,
+		ListBar,
 	}
 }

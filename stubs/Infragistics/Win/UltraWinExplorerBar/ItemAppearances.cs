@@ -6,5 +6,6 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public Appearance ActiveAppearance { get; set; } = new Appearance();
 		public Appearance Appearance { get; set; } = new Appearance();
 		public Appearance CheckedAppearance { get; set; } = new Appearance();
+		public Appearance HotTrackAppearance { get; set; } = new Appearance();
 	}
 }

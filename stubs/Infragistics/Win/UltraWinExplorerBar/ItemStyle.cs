@@ -5,6 +5,8 @@ namespace Infragistics.Win.UltraWinExplorerBar
 	{
 		Default,
 		Hyperlink,
-		RadioButton
+		RadioButton,
+		Label,
+		Separator
 	}
 }

@@ -59,7 +59,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public event CancelableItemExitingEditModeEventHandler ItemExitingEditMode;
 		public event ItemEventHandler ItemRemoved;
 		public event CancelableItemEventHandler ItemRemoving;
-		public event GroupEventHandler SelectedGroupChanged;
+		public event SelectedGroupChangedEventHandler SelectedGroupChanged;
 		public event CancelableGroupEventHandler SelectedGroupChanging;
 
 		/// <summary>The user's clicks, drags and caption edits raise the other events; the stand-in raises these for groups and items
@@ -148,7 +148,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public Size ImageSizeLarge { get; set; }
 		public UltraExplorerBarStyle Style { get; set; }
 		public UltraExplorerBarViewStyle ViewStyle { get; set; }
-		public Appearance Appearance { get; set; }
+		public Appearance Appearance { get; set; } = new Appearance();
 		public UIElementBorderStyle BorderStyle { get; set; }
 		public UltraExplorerBarGroupSettings GroupSettings { get; } = new UltraExplorerBarGroupSettings();
 		public Color ImageTransparentColor { get; set; }

@@ -10,6 +10,37 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			this.Items.Group = this;
 		}
 
+		public UltraExplorerBarGroup(string key)
+			: this()
+		{
+			this.Key = key;
+		}
+
+		public object Tag { get; set; }
+		public bool Enabled { get; set; } = true;
+
+		/// <summary>Resolves the group's header appearance into the appearance data: what its large header appearance sets, then a font (the data's font data is never left null).</summary>
+		public void ResolveHeaderAppearance(ref AppearanceData appData, ref AppearancePropFlags requestedProps, bool isHotTracking, bool isActive, bool isSelected, bool isExpanded, bool isPressed, bool isEnabled)
+		{
+			this.Settings.AppearancesLarge.HeaderAppearance.MergeData(ref appData, ref requestedProps);
+			if (appData.FontData == null)
+				appData.FontData = new FontData();
+		}
+		public string ToolTipText { get; set; }
+
+		/// <summary>Whether the group is its explorer bar's selected group; selecting it raises the bar's SelectedGroupChanged.</summary>
+		public bool Selected
+		{
+			get { return this.Bar != null && this.Bar.SelectedGroup == this; }
+			set
+			{
+				if (this.Bar != null && value)
+					this.Bar.SelectedGroup = this;
+				else if (this.Bar != null && this.Bar.SelectedGroup == this)
+					this.Bar.SelectedGroup = null;
+			}
+		}
+
 		/// <summary>The explorer bar whose groups hold this group.</summary>
 		internal UltraExplorerBar Bar { get; set; }
 

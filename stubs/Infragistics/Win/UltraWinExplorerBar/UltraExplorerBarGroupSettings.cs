@@ -13,6 +13,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public GroupAppearances AppearancesSmall { get; } = new GroupAppearances();
 
 		public GroupStyle Style { get; set; }
+		public UIElementButtonStyle HeaderButtonStyle { get; set; }
 		public int ContainerHeight { get; set; }
 		public DefaultableBoolean AllowDrag { get; set; }
 		public DefaultableBoolean AllowEdit { get; set; }

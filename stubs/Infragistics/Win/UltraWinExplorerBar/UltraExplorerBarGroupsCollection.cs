@@ -60,6 +60,14 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			this.owner.OnGroupsChanged();
 		}
 
+		/// <summary>Adds a new group of the key and text and returns it.</summary>
+		public UltraExplorerBarGroup Add(string key, string text)
+		{
+			UltraExplorerBarGroup group = new UltraExplorerBarGroup { Key = key, Text = text };
+			this.Add(group);
+			return group;
+		}
+
 		/// <summary>Adds a new group (GroupAdding can cancel it; GroupAdded follows); null when cancelled.</summary>
 		public UltraExplorerBarGroup Add()
 		{

@@ -30,6 +30,20 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			}
 		}
 		public string ForceApplyResources { get; set; }
+
+		/// <summary>The item's settings with its style resolved: its own style, else its group's item style, else the bar's.</summary>
+		public UltraExplorerBarItemSettings SettingsResolved
+		{
+			get
+			{
+				ItemStyle style = this.Settings.Style;
+				if (style == ItemStyle.Default && this.Group != null)
+					style = this.Group.ItemSettings.Style;
+				if (style == ItemStyle.Default && this.Group != null && this.Group.Bar != null)
+					style = this.Group.Bar.ItemSettings.Style;
+				return new UltraExplorerBarItemSettings { Style = style, Indent = this.Settings.Indent, UseDefaultImage = this.Settings.UseDefaultImage, HotTrackStyle = this.Settings.HotTrackStyle, AllowEdit = this.Settings.AllowEdit };
+			}
+		}
 		public bool Visible { get; set; } = true;
 
 		/// <summary>Shows the item's group in the bar.</summary>

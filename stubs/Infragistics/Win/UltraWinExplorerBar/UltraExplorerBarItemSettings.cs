@@ -9,5 +9,10 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public DefaultableBoolean AllowEdit { get; set; }
 		public ItemAppearances AppearancesSmall { get; } = new ItemAppearances();
 		public ItemAppearances AppearancesLarge { get; } = new ItemAppearances();
+
+		/// <summary>The space, in pixels, in front of the item's image and text.</summary>
+		public int Indent { get; set; }
+		public DefaultableBoolean UseDefaultImage { get; set; }
+		public ItemHotTrackStyle HotTrackStyle { get; set; }
 	}
 }

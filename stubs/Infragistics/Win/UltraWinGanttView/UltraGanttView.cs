@@ -7,12 +7,12 @@ namespace Infragistics.Win.UltraWinGanttView
 {
 	public class UltraGanttView : Control, ISupportInitialize
 	{
-		private CalendarInfo calendarInfo;
+		private UltraCalendarInfo calendarInfo;
 
-		/// <summary>The calendar whose tasks are shown.</summary>
-		public CalendarInfo CalendarInfo
+		/// <summary>The calendar whose tasks are shown; a view given none makes its own.</summary>
+		public UltraCalendarInfo CalendarInfo
 		{
-			get { return this.calendarInfo; }
+			get { return this.calendarInfo ?? (this.calendarInfo = new UltraCalendarInfo()); }
 			set { this.calendarInfo = value; }
 		}
 
@@ -21,6 +21,8 @@ namespace Infragistics.Win.UltraWinGanttView
 
 		public UltraCalendarLook CalendarLook { get; set; }
 		public GanttViewGridSettings GridSettings { get; } = new GanttViewGridSettings();
+		public GanttViewTaskSettings TaskSettings { get; } = new GanttViewTaskSettings();
+		public GanttViewTimelineSettings TimelineSettings { get; } = new GanttViewTimelineSettings();
 		public int VerticalSplitterMinimumResizeWidth { get; set; }
 
 		public void BeginInit()

@@ -28,7 +28,7 @@ namespace Infragistics.Win.UltraWinGanttView
 				container.Add(this);
 		}
 
-		public event EventHandler<InitializeGanttViewEventArgs> InitializeGanttView;
+		public event Infragistics.Win.UltraWinGanttView.Printing.InitializeGanttViewEventHandler InitializeGanttView;
 
 		public UltraGanttView GanttView { get; set; }
 		public GanttViewLegendSettings LegendSettings { get; } = new GanttViewLegendSettings();

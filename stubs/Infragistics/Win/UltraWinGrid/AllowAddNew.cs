@@ -8,6 +8,7 @@ namespace Infragistics.Win.UltraWinGrid
 		TemplateOnTop,
 		TemplateOnBottom,
 		TemplateOnTopWithTabRepeat,
-		FixedAddRowOnBottom
+		FixedAddRowOnBottom,
+		Yes,
 	}
 }

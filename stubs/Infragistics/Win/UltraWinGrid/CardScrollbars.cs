@@ -4,6 +4,7 @@ namespace Infragistics.Win.UltraWinGrid
 	public enum CardScrollbars
 	{
 		Automatic,
-		None
+		None,
+		Never
 	}
 }

@@ -11,5 +11,10 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		public UltraGridCell Cell { get; private set; }
+
+		public override ISelectableItem SelectableItem
+		{
+			get { return this.Cell; }
+		}
 	}
 }

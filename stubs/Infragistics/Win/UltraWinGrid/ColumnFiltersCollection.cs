@@ -25,6 +25,13 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		/// <summary>The filter of the band's column at the index.</summary>
+		/// <summary>Drops every condition of every column's filter.</summary>
+		public void ClearAllFilters()
+		{
+			foreach (ColumnFilter filter in this.filters.Values)
+				filter.FilterConditions.Clear();
+		}
+
 		/// <summary>The filter of each column of the band.</summary>
 		public object[] All
 		{
@@ -36,6 +43,9 @@ namespace Infragistics.Win.UltraWinGrid
 				return all.ToArray();
 			}
 		}
+
+		/// <summary>How the filters of different columns combine (kept; the stand-in filters no rows).</summary>
+		public FilterLogicalOperator LogicalOperator { get; set; }
 
 		public ColumnFilter this[int index]
 		{

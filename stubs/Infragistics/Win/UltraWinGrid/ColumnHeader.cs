@@ -4,6 +4,16 @@ namespace Infragistics.Win.UltraWinGrid
 	public class ColumnHeader : HeaderBase
 	{
 		public int VisiblePosition { get; set; }
+
+		/// <summary>Whether the grid's selection holds the column.</summary>
+		public bool Selected
+		{
+			get
+			{
+				UltraGrid grid = this.Column == null || this.Column.Layout == null ? null : this.Column.Layout.Grid;
+				return grid != null && grid.Selected.Columns.Contains(this);
+			}
+		}
 		public bool Fixed { get; set; }
 		public DefaultableBoolean FixOnRight { get; set; }
 		public TextOrientationInfo TextOrientation { get; set; }

@@ -20,6 +20,10 @@ namespace Infragistics.Win.UltraWinGrid
 				foreach (UltraGridColumn column in this.columns)
 					if (column.Key == key)
 						return column;
+				// Keys are found regardless of case (callers name one data column "...SpaceportID" and "...SpacePortID").
+				foreach (UltraGridColumn column in this.columns)
+					if (string.Equals(column.Key, key, System.StringComparison.OrdinalIgnoreCase))
+						return column;
 				throw new System.ArgumentException("No column with the key '" + key + "'.", "key");
 			}
 		}

@@ -6,5 +6,6 @@ namespace Infragistics.Win.UltraWinGrid
 		Equals,
 		Contains,
 		StartsWith,
+		Default,
 	}
 }

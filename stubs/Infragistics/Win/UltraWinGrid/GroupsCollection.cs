@@ -18,6 +18,16 @@ namespace Infragistics.Win.UltraWinGrid
 			this.band = band;
 		}
 
+		/// <summary>Adds the designer's groups to the band.</summary>
+		public void AddRange(UltraGridGroup[] groups)
+		{
+			foreach (UltraGridGroup group in groups)
+			{
+				group.Band = this.band;
+				this.groups.Add(group);
+			}
+		}
+
 		/// <summary>Adds a group with no key to the band.</summary>
 		public UltraGridGroup Add()
 		{

@@ -5,6 +5,7 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class RowEditTemplateDialogSettings
 	{
+		public string Caption { get; set; }
 		public System.Windows.Forms.IButtonControl AcceptButton { get; set; }
 		public System.Windows.Forms.IButtonControl CancelButton { get; set; }
 	}

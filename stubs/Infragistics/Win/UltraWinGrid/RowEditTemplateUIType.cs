@@ -3,8 +3,12 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public enum RowEditTemplateUIType
 	{
-		Default,
-		None,
-		RowSelectorImage,
+		// Flags: None is no part at all (callers Or the parts together starting from None).
+		Default = 1,
+		None = 0,
+		RowSelectorImage = 2,
+		OnEnterEditMode = 4,
+		OnDoubleClickRow = 8,
+		RowSelector = 16,
 	}
 }

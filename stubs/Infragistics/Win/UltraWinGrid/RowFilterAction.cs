@@ -7,5 +7,7 @@ namespace Infragistics.Win.UltraWinGrid
 		AppearancesOnly,
 		DisableFilteredOutRows,
 		HideFilteredOutRows,
+		FilterCells,
+		RowsAndCells,
 	}
 }

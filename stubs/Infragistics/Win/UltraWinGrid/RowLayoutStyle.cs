@@ -4,6 +4,7 @@ namespace Infragistics.Win.UltraWinGrid
 	public enum RowLayoutStyle
 	{
 		None,
-		GroupLayout
+		GroupLayout,
+		ColumnLayout
 	}
 }

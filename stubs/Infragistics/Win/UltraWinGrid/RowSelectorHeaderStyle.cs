@@ -6,6 +6,7 @@ namespace Infragistics.Win.UltraWinGrid
 		Default,
 		ColumnChooserButtonWithSeparator,
 		ExtendFirstColumn,
-		ColumnChooserButton
+		ColumnChooserButton,
+		SeparateElement
 	}
 }

@@ -7,6 +7,7 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class RowsCollection : IEnumerable<UltraGridRow>
 	{
+		public FixedRowsCollection FixedRows { get; } = new FixedRowsCollection();
 		private readonly UltraGrid grid;
 		private readonly Dictionary<object, UltraGridRow> rows = new Dictionary<object, UltraGridRow>();
 
@@ -151,5 +152,28 @@ namespace Infragistics.Win.UltraWinGrid
 
 		public SummaryValuesCollection SummaryValues { get { return this.summaryValues ?? (this.summaryValues = new SummaryValuesCollection(this)); } }
 		private SummaryValuesCollection summaryValues;
+		/// <summary>The rows as an array (each an UltraGridRow).</summary>
+		public object[] All
+		{
+			get { return System.Linq.Enumerable.ToArray(System.Linq.Enumerable.Cast<object>(this)); }
+		}
+		/// <summary>The rows not hidden.</summary>
+		public int VisibleRowCount
+		{
+			get { return System.Linq.Enumerable.Count(this, r => !r.HiddenResolved); }
+		}
+		/// <summary>The row at the position among the rows not hidden (null past either end).</summary>
+		public UltraGridRow GetRowAtVisibleIndex(int visibleIndex)
+		{
+			System.Collections.Generic.List<UltraGridRow> visible = System.Linq.Enumerable.ToList(System.Linq.Enumerable.Where(this, r => !r.HiddenResolved));
+			return visibleIndex >= 0 && visibleIndex < visible.Count ? visible[visibleIndex] : null;
+		}
+		/// <summary>The row that many visible rows after (or before, negative) the row (null past either end).</summary>
+		public UltraGridRow GetRowAtVisibleIndexOffset(UltraGridRow row, int offset)
+		{
+			System.Collections.Generic.List<UltraGridRow> visible = System.Linq.Enumerable.ToList(System.Linq.Enumerable.Where(this, r => !r.HiddenResolved));
+			int index = visible.IndexOf(row);
+			return index < 0 ? null : this.GetRowAtVisibleIndex(index + offset);
+		}
 	}
 }

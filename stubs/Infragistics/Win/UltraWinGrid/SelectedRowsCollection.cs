@@ -57,5 +57,10 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			return this.GetEnumerator();
 		}
+		public void AddRange(object[] rows)
+		{
+			foreach (UltraGridRow row in rows)
+				this.Add(row);
+		}
 	}
 }

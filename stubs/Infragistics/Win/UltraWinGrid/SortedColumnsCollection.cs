@@ -34,6 +34,35 @@ namespace Infragistics.Win.UltraWinGrid
 			return this.columns.Count - 1;
 		}
 
+		public bool Contains(UltraGridColumn column)
+		{
+			return this.columns.Contains(column);
+		}
+
+		/// <summary>Adds the column with that key to the sort (no grouping).</summary>
+		public int Add(string key, bool descending)
+		{
+			return this.Add(key, descending, false);
+		}
+
+		/// <summary>Adds the column to the sort (no grouping).</summary>
+		public int Add(UltraGridColumn column, bool descending)
+		{
+			return this.Add(column.Key, descending, false);
+		}
+
+		/// <summary>Takes the column out of the sort; it loses its sort indicator.</summary>
+		public void Remove(UltraGridColumn column)
+		{
+			if (this.columns.Remove(column))
+				column.SortIndicator = SortIndicator.None;
+		}
+
+		/// <summary>Sorts the rows again by the sorted columns (the stand-in grid keeps its rows in the bound list's order).</summary>
+		public void RefreshSort(bool regroup)
+		{
+		}
+
 		/// <summary>Drops every sorted column; they lose their sort indicators.</summary>
 		public void Clear()
 		{

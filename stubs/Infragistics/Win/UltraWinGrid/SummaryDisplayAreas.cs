@@ -8,6 +8,11 @@ namespace Infragistics.Win.UltraWinGrid
 	{
 		None = 0,
 		Top = 1,
-		Default = 2
+		Default = 2,
+		TopFixed = 4,
+		Bottom = 8,
+		BottomFixed = 16,
+		InGroupByRows = 32,
+		GroupByRowsFooter = 64
 	}
 }

@@ -3,6 +3,7 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class SummarySettings : Infragistics.Win.CalcEngine.IFormulaProvider
 	{
+		public Appearance Appearance { get; set; } = new Appearance();
 		internal SummarySettings()
 		{
 		}

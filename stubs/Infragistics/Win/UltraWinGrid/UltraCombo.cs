@@ -23,8 +23,8 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		public event InitializeLayoutEventHandler InitializeLayout;
-		public event EventHandler<Infragistics.Win.PropertyChangedEventArgs> PropertyChanged;
-		public event EventHandler<Infragistics.Win.EditorCheckedListSettings.CheckStateChangedEventArgs> CheckStateChanged;
+		public event Infragistics.Win.PropertyChangedEventHandler PropertyChanged;
+		public event Infragistics.Win.EditorCheckedListSettings.CheckStateChangedHandler CheckStateChanged;
 
 		private CheckedListSettings checkedListSettings;
 
@@ -111,9 +111,11 @@ namespace Infragistics.Win.UltraWinGrid
 					return;
 				this.value = value;
 				// The row of the value (if the list holds it) becomes the selected row and gives the text.
+				// An enum value also finds the item that is its name (a list of the enum's names).
 				this.selectedRow = null;
 				foreach (UltraGridRow row in this.Rows)
-					if (object.Equals(ItemMember(row.ListObject, this.ValueMember), value))
+					if (object.Equals(ItemMember(row.ListObject, this.ValueMember), value)
+						|| (value is Enum && ItemMember(row.ListObject, this.ValueMember) is string && (string)ItemMember(row.ListObject, this.ValueMember) == value.ToString()))
 					{
 						this.selectedRow = row;
 						this.Text = Convert.ToString(ItemMember(row.ListObject, this.DisplayMember));
@@ -229,5 +231,39 @@ namespace Infragistics.Win.UltraWinGrid
 			this.Invalidate();
 		}
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
+		/// <summary>Lists the member of the data source (a data set's table) as the combo's rows.</summary>
+		public void SetDataBinding(object dataSource, string dataMember)
+		{
+			this.DataSource = dataSource is System.Data.DataSet && !string.IsNullOrEmpty(dataMember) ? ((System.Data.DataSet)dataSource).Tables[dataMember] : dataSource;
+		}
+		/// <summary>The stand-in combo has no list window: dropped down is only a state PerformAction changes (closing it raises AfterCloseUp).</summary>
+		public bool IsDroppedDown { get; private set; }
+		public bool PerformAction(UltraComboAction action)
+		{
+			bool wasDroppedDown = this.IsDroppedDown;
+			this.IsDroppedDown = action == UltraComboAction.Dropdown;
+			if (wasDroppedDown && !this.IsDroppedDown && this.AfterCloseUp != null)
+				this.AfterCloseUp(this, EventArgs.Empty);
+			return true;
+		}
+
+		/// <summary>Raised when the drop-down list closes.</summary>
+		public event EventHandler AfterCloseUp;
+
+		/// <summary>The combo's edit portion (the stand-in keeps a text box that is not shown).</summary>
+		public System.Windows.Forms.TextBox Textbox { get; } = new System.Windows.Forms.TextBox();
+		public bool LimitToList { get; set; }
+		public Appearance Appearance { get; set; } = new Appearance();
+		/// <summary>Whether the text is the display text of one of the rows.</summary>
+		public bool IsItemInList()
+		{
+			foreach (UltraGridRow row in this.Rows)
+			{
+				object text = !string.IsNullOrEmpty(this.DisplayMember) && row.Band.Columns.Exists(this.DisplayMember) ? row.Cells[this.DisplayMember].Value : ItemMember(row.ListObject, this.DisplayMember);
+				if (Convert.ToString(text) == this.Text)
+					return true;
+			}
+			return false;
+		}
 	}
 }

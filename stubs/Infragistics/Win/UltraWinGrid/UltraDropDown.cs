@@ -48,7 +48,19 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			this.dataSource = dataSource;
 			this.dataMember = dataMember;
-			this.list = System.Windows.Forms.ListBindingHelper.GetList(dataSource, dataMember ?? string.Empty) as System.Collections.IList;
+			// Between BeginInit and EndInit a source that can't give the member yet (its own source is set later) is bound at EndInit.
+			this.bindAtEndInit = false;
+			try
+			{
+				this.list = System.Windows.Forms.ListBindingHelper.GetList(dataSource, dataMember ?? string.Empty) as System.Collections.IList;
+			}
+			catch (ArgumentException)
+			{
+				if (!this.initializing)
+					throw;
+				this.bindAtEndInit = true;
+				return;
+			}
 			// Band 0 gets a column for each field of the rows.
 			if (this.list != null)
 			{
@@ -56,13 +68,29 @@ namespace Infragistics.Win.UltraWinGrid
 				foreach (PropertyDescriptor property in System.Windows.Forms.ListBindingHelper.GetListItemProperties(this.list))
 					if (!band.Columns.Exists(property.Name))
 						band.Columns.Add(new UltraGridColumn(band, property.Name, property));
+				// The layout is initialized (unbound columns may be added), then each row (their values may be set).
+				if (this.InitializeLayout != null)
+					this.InitializeLayout(this, new InitializeLayoutEventArgs(this.displayLayout));
+				this.rows = new System.Collections.Generic.List<UltraGridRow>();
+				foreach (object item in this.list)
+				{
+					UltraGridRow row = new UltraGridRow(null, item) { OwnBand = band };
+					this.rows.Add(row);
+					if (this.InitializeRow != null)
+						this.InitializeRow(this, new InitializeRowEventArgs(row, false));
+				}
 			}
 		}
+
+		private System.Collections.Generic.List<UltraGridRow> rows;
 
 		private object Field(int index, string member)
 		{
 			object row = this.list[index];
 			System.ComponentModel.PropertyDescriptor property = string.IsNullOrEmpty(member) ? null : System.Windows.Forms.ListBindingHelper.GetListItemProperties(this.list).Find(member, true);
+			// An unbound column's value is the one its row's cell holds.
+			if (property == null && !string.IsNullOrEmpty(member) && this.rows != null && index < this.rows.Count && this.displayLayout.Bands[0].Columns.Exists(member))
+				return this.rows[index].Cells[member].Value;
 			return property == null ? row : property.GetValue(row);
 		}
 
@@ -135,12 +163,25 @@ namespace Infragistics.Win.UltraWinGrid
 		public event InitializeRowEventHandler InitializeRow;
 		public event EventHandler<RowSelectedEventArgs> RowSelected;
 
+		private bool initializing;
+		private bool bindAtEndInit;
+
 		public void BeginInit()
 		{
+			this.initializing = true;
 		}
 
 		public void EndInit()
 		{
+			this.initializing = false;
+			if (!this.bindAtEndInit)
+				return;
+			// A source still initializing itself (a BindingSource whose EndInit comes later) is bound once it is initialized.
+			ISupportInitializeNotification source = this.dataSource as ISupportInitializeNotification;
+			if (source != null && !source.IsInitialized)
+				source.Initialized += (sender, e) => this.SetDataBinding(this.dataSource, this.dataMember);
+			else
+				this.SetDataBinding(this.dataSource, this.dataMember);
 		}
 	}
 }

@@ -55,14 +55,53 @@ namespace Infragistics.Win.UltraWinGrid
 		public event EventHandler AfterEnterEditMode;
 		public event EventHandler AfterExitEditMode;
 		public event CancelEventHandler BeforeRowDeactivate;
-		public event EventHandler<BeforeRowEditTemplateDisplayedEventArgs> BeforeRowEditTemplateDisplayed;
+		public event BeforeRowEditTemplateDisplayedEventHandler BeforeRowEditTemplateDisplayed;
+		public event BeforeRowEditTemplateClosedEventHandler BeforeRowEditTemplateClosed;
+		public event AfterRowEditTemplateClosedEventHandler AfterRowEditTemplateClosed;
+
+		/// <summary>Raises BeforeRowEditTemplateDisplayed; true when a handler cancelled.</summary>
+		internal bool OnBeforeRowEditTemplateDisplayed(UltraGridRowEditTemplate template)
+		{
+			BeforeRowEditTemplateDisplayedEventArgs e = new BeforeRowEditTemplateDisplayedEventArgs { Template = template };
+			if (this.BeforeRowEditTemplateDisplayed != null)
+				this.BeforeRowEditTemplateDisplayed(this, e);
+			return e.Cancel;
+		}
+
+		/// <summary>Raises BeforeRowEditTemplateClosed; true when a handler cancelled a close that isn't forced.</summary>
+		internal bool OnBeforeRowEditTemplateClosed(UltraGridRowEditTemplate template, bool forceClosing)
+		{
+			BeforeRowEditTemplateClosedEventArgs e = new BeforeRowEditTemplateClosedEventArgs(template, forceClosing);
+			if (this.BeforeRowEditTemplateClosed != null)
+				this.BeforeRowEditTemplateClosed(this, e);
+			return e.Cancel && !forceClosing;
+		}
+
+		internal void OnAfterRowEditTemplateClosed(UltraGridRowEditTemplate template)
+		{
+			if (this.AfterRowEditTemplateClosed != null)
+				this.AfterRowEditTemplateClosed(this, new AfterRowEditTemplateClosedEventArgs(template));
+		}
+
+		/// <summary>A double click on a cell raises DoubleClickCell and DoubleClickRow (cell area); on a row of a band that has a row edit template it shows the template for the row.</summary>
+		protected override void OnMouseDoubleClick(MouseEventArgs e)
+		{
+			base.OnMouseDoubleClick(e);
+			UltraGridCell cell = e.Button == MouseButtons.Left ? this.GetCellFromPoint(e.Location) : null;
+			if (cell != null && this.DoubleClickCell != null)
+				this.DoubleClickCell(this, new DoubleClickCellEventArgs { Cell = cell });
+			if (cell != null && this.DoubleClickRow != null)
+				this.DoubleClickRow(this, new DoubleClickRowEventArgs { Row = cell.Row, RowArea = RowArea.CellArea });
+			if (cell != null && cell.Row.Band.RowEditTemplate != null)
+				cell.Row.ShowEditTemplate();
+		}
 		public event EventHandler<CancelableRowEventArgs> BeforeRowExpanded;
 		public event EventHandler<BeforeRowFilterChangedEventArgs> BeforeRowFilterChanged;
 		public event EventHandler<BeforeRowFilterDropDownPopulateEventArgs> BeforeRowFilterDropDownPopulate;
 		public event EventHandler<BeforeRowRegionScrollEventArgs> BeforeRowRegionScroll;
 		public event EventHandler<BeforeSortChangeEventArgs> BeforeSortChange;
 		public event EventHandler<InitializeGroupByRowEventArgs> InitializeGroupByRow;
-		public event EventHandler<CancelablePrintEventArgs> InitializePrint;
+		public event InitializePrintEventHandler InitializePrint;
 
 		internal void OnInitializePrint(CancelablePrintEventArgs e)
 		{
@@ -357,6 +396,8 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
+		private readonly System.Collections.Generic.Dictionary<string, UltraGridRowEditTemplate> childBandTemplates = new System.Collections.Generic.Dictionary<string, UltraGridRowEditTemplate>();
+
 		/// <summary>Adds a column for each field of the band's list items; a field holding a list becomes a child band.</summary>
 		private void AddColumns(UltraGridBand band, PropertyDescriptor[] listAccessors)
 		{
@@ -368,6 +409,9 @@ namespace Infragistics.Win.UltraWinGrid
 					childBand.Key = property.Name;
 					childBand.ParentBand = band;
 					childBand.ChildProperty = property;
+					UltraGridRowEditTemplate template;
+					if (this.childBandTemplates.TryGetValue(property.Name, out template))
+						childBand.RowEditTemplate = template;
 					this.displayLayout.Bands.Add(childBand);
 					PropertyDescriptor[] childAccessors = new PropertyDescriptor[listAccessors == null ? 1 : listAccessors.Length + 1];
 					if (listAccessors != null)
@@ -493,6 +537,13 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
+		/// <summary>Writes pending edits of the current row to the data source.</summary>
+		public void UpdateData()
+		{
+			if (this.currencyManager != null)
+				this.currencyManager.EndCurrentEdit();
+		}
+
 		private int updateCount;
 
 		/// <summary>Holds off painting until the matching EndUpdate.</summary>
@@ -508,6 +559,20 @@ namespace Infragistics.Win.UltraWinGrid
 				this.updateCount--;
 			if (this.updateCount == 0)
 				this.Invalidate();
+		}
+
+		internal bool OnBeforeCardCompressedStateChanged(UltraGridRow row, CardCompressedState newState)
+		{
+			BeforeCardCompressedStateChangedEventArgs e = new BeforeCardCompressedStateChangedEventArgs { NewCompressedState = newState };
+			if (this.BeforeCardCompressedStateChanged != null)
+				this.BeforeCardCompressedStateChanged(this, e);
+			return !e.Cancel;
+		}
+
+		internal void OnAfterCardCompressedStateChanged(UltraGridRow row)
+		{
+			if (this.AfterCardCompressedStateChanged != null)
+				this.AfterCardCompressedStateChanged(this, new AfterCardCompressedStateChangedEventArgs { Row = row });
 		}
 
 		/// <summary>Raises PropertyChanged for a change of a setting of the grid's layout.</summary>
@@ -568,6 +633,10 @@ namespace Infragistics.Win.UltraWinGrid
 			this.list = this.dataSource == null ? null : ListBindingHelper.GetList(this.dataSource, this.BoundMember) as IList;
 			UltraGridBand band = this.displayLayout.Bands[0];
 			band.Columns.ClearBound();
+			// The row edit templates of the child bands (the designer's) go to the bound child bands of the same key.
+			foreach (UltraGridBand childBand in this.displayLayout.Bands)
+				if (childBand != band && childBand.Key != null && childBand.RowEditTemplate != null)
+					this.childBandTemplates[childBand.Key] = childBand.RowEditTemplate;
 			this.displayLayout.Bands.RemoveChildBands();
 			this.rows.Reset();
 			this.activeCell = null;

@@ -3,6 +3,8 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class UltraGridBand
 	{
+		public UltraGridRowEditTemplate RowEditTemplate { get; set; }
+		public string SummaryFooterCaption { get; set; }
 		public bool Expandable { get; set; } = true;
 		public int LevelCount { get; set; } = 1;
 		public int AutoPreviewMaxLines { get; set; }
@@ -122,11 +124,16 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return GroupBySummaryDisplayStyle.Text; }
 		}
 
-		/// <summary>The indent of a group-by row under another, in pixels.</summary>
+		/// <summary>The indent of a group-by row under another, in pixels: the band's setting, 20 when unset (-1).</summary>
 		public int IndentationGroupByRowResolved
 		{
-			get { return 20; }
+			get { return this.IndentationGroupByRow >= 0 ? this.IndentationGroupByRow : 20; }
 		}
+
+		/// <summary>The indent of a group-by row under another (-1: the default).</summary>
+		public int IndentationGroupByRow { get; set; } = -1;
+		/// <summary>The width left for a group-by row's expansion indicator (-1: the default).</summary>
+		public int IndentationGroupByRowExpansionIndicator { get; set; } = -1;
 
 		public UIElementBorderStyle BorderStyleCellResolved
 		{

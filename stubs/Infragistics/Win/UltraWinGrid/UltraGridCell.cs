@@ -3,7 +3,7 @@ using System;
 
 namespace Infragistics.Win.UltraWinGrid
 {
-	public class UltraGridCell
+	public class UltraGridCell : ISelectableItem
 	{
 		private object unboundValue;
 
@@ -40,7 +40,8 @@ namespace Infragistics.Win.UltraWinGrid
 				if (this.Column.Property == null || this.Row.ListObject == null)
 				{
 					this.unboundValue = value;
-					this.Row.Grid.OnAfterCellUpdate(new CellEventArgs(this));
+					if (this.Row.Grid != null)
+						this.Row.Grid.OnAfterCellUpdate(new CellEventArgs(this));
 					return;
 				}
 				try
@@ -50,12 +51,14 @@ namespace Infragistics.Win.UltraWinGrid
 				catch (Exception exception)
 				{
 					ErrorEventArgs e = new ErrorEventArgs(exception);
-					this.Row.Grid.OnError(e);
+					if (this.Row.Grid != null)
+						this.Row.Grid.OnError(e);
 					if (!e.Cancel)
 						throw;
 					return;
 				}
-				this.Row.Grid.OnAfterCellUpdate(new CellEventArgs(this));
+				if (this.Row.Grid != null)
+					this.Row.Grid.OnAfterCellUpdate(new CellEventArgs(this));
 			}
 		}
 
@@ -112,6 +115,23 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			this.IsInEditMode = false;
 		}
+
+		/// <summary>Whether the grid's selection holds the cell.</summary>
+		public bool Selected
+		{
+			get { return this.Row != null && this.Row.Grid != null && System.Linq.Enumerable.Contains(this.Row.Grid.Selected.Cells, this); }
+		}
+
+		/// <summary>Whether an appearance object of the cell's own exists.</summary>
+		public bool HasAppearance
+		{
+			get { return this.appearance != null; }
+		}
+
+		bool ISelectableItem.IsDraggable { get { return false; } }
+		bool ISelectableItem.IsSelectable { get { return true; } }
+		bool ISelectableItem.IsSelected { get { return this.Selected; } }
+		bool ISelectableItem.IsTabStop { get { return true; } }
 
 		public Appearance Appearance { get { return this.appearance ?? (this.appearance = new Appearance()); } set { this.appearance = value; } }
 		private Appearance appearance;

@@ -1,10 +1,52 @@
-// Stand-in for the vendor control library (not its code): a control that shows and edits one cell of the row in a row edit template.
+// Stand-in for the vendor control library (not its code): a control that shows and edits one cell of the row in a row edit template (a text box: the cell's text when the template shows, written back to the cell when the template closes with its changes).
 using System;
+using System.ComponentModel;
+using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinGrid
 {
 	public class UltraGridCellProxy : System.Windows.Forms.Control
 	{
+		private readonly TextBox editor = new TextBox { Dock = DockStyle.Fill };
+
+		public UltraGridCellProxy()
+		{
+			this.Controls.Add(this.editor);
+		}
+
 		public string ColumnKey { get; set; }
+		public bool UseGridAppearances { get; set; } = true;
+
+		/// <summary>The cell of the row the template around the proxy shows (null when it shows none).</summary>
+		internal UltraGridCell Cell
+		{
+			get
+			{
+				Control parent = this.Parent;
+				while (parent != null && !(parent is UltraGridRowEditTemplate))
+					parent = parent.Parent;
+				UltraGridRowEditTemplate template = parent as UltraGridRowEditTemplate;
+				if (template == null || template.Row == null || string.IsNullOrEmpty(this.ColumnKey) || !template.Row.Band.Columns.Exists(this.ColumnKey))
+					return null;
+				return template.Row.Cells[this.ColumnKey];
+			}
+		}
+
+		/// <summary>Shows the cell's text.</summary>
+		internal void LoadFromCell()
+		{
+			UltraGridCell cell = this.Cell;
+			this.editor.Text = cell == null ? string.Empty : cell.Text;
+		}
+
+		/// <summary>Writes an edited text back to the cell, converted to the column's type.</summary>
+		internal void SaveToCell()
+		{
+			UltraGridCell cell = this.Cell;
+			if (cell == null || this.editor.Text == cell.Text)
+				return;
+			Type type = cell.Column.DataType;
+			cell.Value = type == null || type == typeof(string) || type == typeof(object) ? this.editor.Text : TypeDescriptor.GetConverter(type).ConvertFromString(this.editor.Text);
+		}
 	}
 }

@@ -5,6 +5,14 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class UltraGridColumn : Infragistics.Win.CalcEngine.IFormulaProvider
 	{
+		public FilterEvaluationTrigger FilterEvaluationTrigger { get; set; }
+		public FilterOperatorLocation FilterOperatorLocation { get; set; }
+		public FilterOperatorDropDownItems FilterOperatorDropDownItems { get; set; }
+		public FilterOperatorDefaultValue FilterOperatorDefaultValue { get; set; }
+		public MergedCellStyle MergedCellStyle { get; set; }
+		public MergedCellContentArea MergedCellContentArea { get; set; }
+		public MergedCellEvaluationType MergedCellEvaluationType { get; set; }
+		public Appearance MergedCellAppearance { get; set; } = new Appearance();
 		public DefaultableBoolean AllowRowFiltering { get; set; }
 		private readonly ColumnHeader header = new ColumnHeader();
 
@@ -66,6 +74,11 @@ namespace Infragistics.Win.UltraWinGrid
 		public int Width { get; set; } = 100;
 		public int MinWidth { get; set; }
 		public int MaxWidth { get; set; }
+		/// <summary>Puts the width back to its default.</summary>
+		public void ResetWidth()
+		{
+			this.Width = 100;
+		}
 		public System.ComponentModel.Component EditorComponent { get; set; }
 
 		/// <summary>The items of the column's editor component or control when it has a list (combo editor, option set), else null.</summary>
@@ -89,6 +102,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public ButtonDisplayStyle ButtonDisplayStyle { get; set; }
 		public SortIndicator SortIndicator { get; set; }
 		public bool IsGroupByColumn { get; set; }
+		/// <summary>How the column's group-by rows group (kept; the stand-in grid does not group).</summary>
+		public GroupByMode GroupByMode { get; set; }
 
 		private System.Type dataType;
 
@@ -101,6 +116,11 @@ namespace Infragistics.Win.UltraWinGrid
 
 		/// <summary>The owner the filter operator drop-down of the column's filter cells asks for its list.</summary>
 		internal EmbeddableEditorOwnerBase FilterOperatorEditorOwnerInfo { get; set; }
+
+		public bool HasCellAppearance
+		{
+			get { return this.cellAppearance != null; }
+		}
 
 		public Appearance CellAppearance { get { return this.cellAppearance ?? (this.cellAppearance = new Appearance()); } set { this.cellAppearance = value; } }
 		private Appearance cellAppearance;
@@ -182,6 +202,11 @@ namespace Infragistics.Win.UltraWinGrid
 		private EmbeddableEditorBase defaultEditor;
 
 		/// <summary>A plain stand-in: the column keeps its width.</summary>
+		public void PerformAutoResize()
+		{
+			this.PerformAutoResize(PerformAutoSizeType.VisibleRows);
+		}
+
 		public void PerformAutoResize(PerformAutoSizeType autoSizeType)
 		{
 		}

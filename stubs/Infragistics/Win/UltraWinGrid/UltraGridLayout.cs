@@ -13,7 +13,7 @@ namespace Infragistics.Win.UltraWinGrid
 		public LoadStyle LoadStyle { get; set; }
 		private readonly BandsCollection bands = new BandsCollection();
 		private readonly ValueListsCollection valueLists = new ValueListsCollection();
-		private readonly UltraGridOverride @override = new UltraGridOverride();
+		private UltraGridOverride @override = new UltraGridOverride();
 
 		public UltraGridLayout()
 		{
@@ -121,8 +121,8 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.RowConnectorStyle == RowConnectorStyle.Default ? RowConnectorStyle.Dotted : this.RowConnectorStyle; }
 		}
 
-		public UIElement UIElement { get { return this.uiElement ?? (this.uiElement = new UltraGridUIElement(this.Grid)); } }
-		private UIElement uiElement;
+		public UltraGridUIElement UIElement { get { return this.uiElement ?? (this.uiElement = new UltraGridUIElement(this.Grid)); } }
+		private UltraGridUIElement uiElement;
 
 		/// <summary>The layout's appearance over a window-coloured background.</summary>
 		public void ResolveLayoutAppearance(ref AppearanceData appData, ref AppearancePropFlags flags, bool ignoreOverrides)
@@ -202,7 +202,8 @@ namespace Infragistics.Win.UltraWinGrid
 				new System.Xml.Linq.XAttribute("CellClickAction", this.Override.CellClickAction));
 			foreach (UltraGridBand band in this.bands)
 			{
-				System.Xml.Linq.XElement bandElement = new System.Xml.Linq.XElement("Band", new System.Xml.Linq.XAttribute("Key", band.Key ?? string.Empty));
+				System.Xml.Linq.XElement bandElement = new System.Xml.Linq.XElement("Band", new System.Xml.Linq.XAttribute("Key", band.Key ?? string.Empty),
+					new System.Xml.Linq.XAttribute("CardView", band.CardView), new System.Xml.Linq.XAttribute("CardStyle", band.CardSettings.Style));
 				foreach (UltraGridColumn column in band.Columns)
 					bandElement.Add(new System.Xml.Linq.XElement("Column", new System.Xml.Linq.XAttribute("Key", column.Key),
 						new System.Xml.Linq.XAttribute("Width", column.Width), new System.Xml.Linq.XAttribute("Hidden", column.Hidden),
@@ -220,6 +221,18 @@ namespace Infragistics.Win.UltraWinGrid
 
 		/// <summary>Loads the layout (the stand-in always reads every category it keeps).</summary>
 		public void Load(System.IO.Stream stream, PropertyCategories propertyCategories)
+		{
+			this.Load(stream);
+		}
+
+		/// <summary>Saves the layout as XML (what Save writes).</summary>
+		public void SaveAsXml(System.IO.Stream stream, PropertyCategories propertyCategories)
+		{
+			this.Save(stream);
+		}
+
+		/// <summary>Loads a layout that SaveAsXml wrote.</summary>
+		public void LoadFromXml(System.IO.Stream stream, PropertyCategories propertyCategories)
 		{
 			this.Load(stream);
 		}
@@ -243,6 +256,11 @@ namespace Infragistics.Win.UltraWinGrid
 				{
 					if ((band.Key ?? string.Empty) != (string)bandElement.Attribute("Key"))
 						continue;
+					if (bandElement.Attribute("CardView") != null)
+					{
+						band.CardView = (bool)bandElement.Attribute("CardView");
+						band.CardSettings.Style = (CardStyle)Enum.Parse(typeof(CardStyle), (string)bandElement.Attribute("CardStyle"));
+					}
 					foreach (System.Xml.Linq.XElement columnElement in bandElement.Elements("Column"))
 						foreach (UltraGridColumn column in band.Columns)
 							if (column.Key == (string)columnElement.Attribute("Key"))
@@ -256,10 +274,13 @@ namespace Infragistics.Win.UltraWinGrid
 				this.Grid.Invalidate();
 		}
 
-		/// <summary>A shallow copy.</summary>
+		/// <summary>A shallow copy, except that it has its own copy of the override's settings (so loading it back restores them).</summary>
 		public object Clone()
 		{
-			return this.MemberwiseClone();
+			UltraGridLayout clone = (UltraGridLayout)this.MemberwiseClone();
+			clone.@override = new UltraGridOverride { Layout = clone };
+			clone.Load(this, PropertyCategories.All);
+			return clone;
 		}
 
 		void ISerializable.GetObjectData(SerializationInfo info, StreamingContext context)

@@ -3,6 +3,40 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class UltraGridOverride
 	{
+		public SummaryDisplayAreas SummaryDisplayArea { get; set; }
+		public Appearance GroupBySummaryValueAppearance { get; set; } = new Appearance();
+		public GroupBySummaryDisplayStyle GroupBySummaryDisplayStyle { get; set; }
+		public int SummaryFooterSpacingBefore { get; set; }
+		public int SummaryFooterSpacingAfter { get; set; }
+		public Appearance SummaryFooterCaptionAppearance { get; set; } = new Appearance();
+		public UIElementBorderStyle BorderStyleSummaryValue { get; set; }
+		public UIElementBorderStyle BorderStyleSummaryFooterCaption { get; set; }
+		public DefaultableBoolean CellMultiLine { get; set; }
+		public FilterEvaluationTrigger FilterEvaluationTrigger { get; set; }
+		public FilterOperatorLocation FilterOperatorLocation { get; set; }
+		public FilterOperatorDropDownItems FilterOperatorDropDownItems { get; set; }
+		public FilterClearButtonLocation FilterClearButtonLocation { get; set; }
+		public FilterOperandStyle FilterOperandStyle { get; set; }
+		public string FilterRowPrompt { get; set; }
+		public Appearance FilterRowAppearance { get; set; } = new Appearance();
+		public Appearance FilterRowAppearanceActive { get; set; } = new Appearance();
+		public Appearance FilterCellAppearance { get; set; } = new Appearance();
+		public Appearance FilterCellAppearanceActive { get; set; } = new Appearance();
+		public Appearance FilterRowSelectorAppearance { get; set; } = new Appearance();
+		public Appearance FilterOperatorAppearance { get; set; } = new Appearance();
+		public Appearance FilterClearButtonAppearance { get; set; } = new Appearance();
+		public Appearance FilterRowPromptAppearance { get; set; } = new Appearance();
+		public UIElementBorderStyle BorderStyleFilterRow { get; set; }
+		public UIElementBorderStyle BorderStyleFilterCell { get; set; }
+		public UIElementBorderStyle BorderStyleFilterOperator { get; set; }
+		public int FilterRowSpacingBefore { get; set; }
+		public int FilterRowSpacingAfter { get; set; }
+		public FixedRowStyle FixedRowStyle { get; set; }
+		public FixedRowSortOrder FixedRowSortOrder { get; set; }
+		public int FixedRowsLimit { get; set; }
+		public Appearance FixedRowAppearance { get; set; } = new Appearance();
+		public Appearance FixedRowCellAppearance { get; set; } = new Appearance();
+		public Appearance FixedRowSelectorAppearance { get; set; } = new Appearance();
 		public MergedCellStyle MergedCellStyle { get; set; }
 		public MergedCellContentArea MergedCellContentArea { get; set; }
 		public Appearance MergedCellAppearance { get; set; } = new Appearance();
@@ -14,7 +48,12 @@ namespace Infragistics.Win.UltraWinGrid
 		public TextOrientationInfo GroupHeaderTextOrientation { get; set; }
 		public string NullText { get; set; }
 		public RowFilterAction RowFilterAction { get; set; }
-		public RowEditTemplateUIType RowEditTemplateUIType { get; set; }
+		public RowFilterMode RowFilterMode { get; set; }
+		public Appearance FilteredInCellAppearance { get; set; } = new Appearance();
+		public Appearance FilteredOutCellAppearance { get; set; } = new Appearance();
+		public Appearance FilteredInRowAppearance { get; set; } = new Appearance();
+		public Appearance FilteredOutRowAppearance { get; set; } = new Appearance();
+		public RowEditTemplateUIType RowEditTemplateUIType { get; set; } = RowEditTemplateUIType.Default;
 		/// <summary>The layout whose grid hears of changes to the header check box settings (set by the layout).</summary>
 		internal UltraGridLayout Layout { get; set; }
 
@@ -91,6 +130,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public Appearance SelectedCellAppearance { get; set; } = new Appearance();
 		public ShowExpansionIndicator ExpansionIndicator { get; set; }
 		public DefaultableBoolean AllowDelete { get; set; }
+		public DefaultableBoolean ActiveAppearancesEnabled { get; set; }
+		public DefaultableBoolean SelectedAppearancesEnabled { get; set; }
 		public DefaultableBoolean AllowRowFiltering { get; set; }
 		public FilterUIType FilterUIType { get; set; }
 		public IFilterUIProvider FilterUIProvider { get; set; }
@@ -181,5 +222,15 @@ namespace Infragistics.Win.UltraWinGrid
 		public Appearance HotTrackCellAppearance { get; set; } = new Appearance();
 		public Appearance HotTrackRowAppearance { get; set; } = new Appearance();
 		public Appearance GroupByRowHotTrackAppearance { get; set; } = new Appearance();
+		public UIElementBorderStyle BorderStyleRowSelector { get; set; }
+		public ColumnSizingArea ColumnSizingArea { get; set; }
+		public DefaultableBoolean WrapHeaderText { get; set; }
+		public HeaderStyle RowSelectorStyle { get; set; }
+		public UIElementButtonStyle ButtonStyle { get; set; }
+		public GroupByRowExpansionStyle GroupByRowExpansionStyle { get; set; }
+		public GroupByRowInitialExpansionState GroupByRowInitialExpansionState { get; set; }
+		public Infragistics.Win.Layout.GridBagLayoutAllowSpanSizing AllowRowLayoutCellSpanSizing { get; set; }
+		public Infragistics.Win.Layout.GridBagLayoutAllowSpanSizing AllowRowLayoutLabelSpanSizing { get; set; }
+		public Infragistics.Win.Layout.GridBagLayoutAllowMoving AllowRowLayoutColMoving { get; set; }
 	}
 }

@@ -21,8 +21,11 @@ namespace Infragistics.Win.UltraWinGrid
 
 		public UltraGridBand Band
 		{
-			get { return this.ParentCollection != null ? this.ParentCollection.Band : this.Grid.DisplayLayout.Bands[0]; }
+			get { return this.ParentCollection != null ? this.ParentCollection.Band : this.OwnBand ?? this.Grid.DisplayLayout.Bands[0]; }
 		}
+
+		/// <summary>The band of a row of a drop-down (which has no grid).</summary>
+		internal UltraGridBand OwnBand { get; set; }
 
 		internal RowsCollection ParentCollection { get; set; }
 
@@ -125,6 +128,43 @@ namespace Infragistics.Win.UltraWinGrid
 				editable.EndEdit();
 			this.Grid.OnAfterRowUpdate(new RowEventArgs { Row = this });
 			return true;
+		}
+
+		/// <summary>The add row the grid shows for a new row (a row of no list object), whose cells nothing has changed (the stand-in keeps no edits on it).</summary>
+		public bool IsUnmodifiedTemplateAddRow
+		{
+			get { return this.ListObject == null; }
+		}
+
+		/// <summary>Shows the band's row edit template for the row, unless a BeforeRowEditTemplateDisplayed handler cancels; false when there is no template or it was cancelled.</summary>
+		public bool ShowEditTemplate()
+		{
+			UltraGridRowEditTemplate template = this.Band.RowEditTemplate;
+			if (template == null || this.Grid == null)
+				return false;
+			this.Grid.ActiveRow = this;
+			template.Row = this;
+			if (this.Grid.OnBeforeRowEditTemplateDisplayed(template))
+			{
+				template.Row = null;
+				return false;
+			}
+			System.ComponentModel.IEditableObject editable = this.ListObject as System.ComponentModel.IEditableObject;
+			if (editable != null)
+				editable.BeginEdit();
+			template.Grid = this.Grid;
+			foreach (UltraGridCellProxy proxy in UltraGridRowEditTemplate.Proxies(template))
+				proxy.LoadFromCell();
+			template.Display();
+			return true;
+		}
+
+		/// <summary>Drops the row's uncommitted changes of its list object.</summary>
+		public void CancelUpdate()
+		{
+			System.ComponentModel.IEditableObject editable = this.ListObject as System.ComponentModel.IEditableObject;
+			if (editable != null)
+				editable.CancelEdit();
 		}
 
 		/// <summary>The first, last, next or previous row of the row's collection (null past either end).</summary>
@@ -242,6 +282,28 @@ namespace Infragistics.Win.UltraWinGrid
 		public int Height { get; set; } = 20;
 		public Activation Activation { get; set; }
 		public string Description { get; set; }
+		/// <summary>The appearance of the row's cells (made on first use).</summary>
+		public Appearance CellAppearance { get { return this.cellAppearance ?? (this.cellAppearance = new Appearance()); } set { this.cellAppearance = value; } }
+		private Appearance cellAppearance;
+
+		public bool HasCellAppearance
+		{
+			get { return this.cellAppearance != null; }
+		}
+
+		public bool IsExpanded
+		{
+			get { return this.Expanded; }
+		}
+
+		/// <summary>Collapses the row and all its descendant rows.</summary>
+		public void CollapseAll()
+		{
+			foreach (RowsCollection childRows in this.ChildRowsCollections)
+				childRows.CollapseAll(true);
+			this.Expanded = false;
+		}
+
 		public Appearance Appearance { get { return this.appearance ?? (this.appearance = new Appearance()); } set { this.appearance = value; } }
 		private Appearance appearance;
 		public int RowSpacingBeforeResolved { get { return 0; } }
@@ -342,5 +404,28 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return new ChildBandsCollection(this); }
 		}
 		public string ToolTipText { get; set; }
+		private bool isCardCompressed;
+
+		/// <summary>A change (as the card's expansion button does) raises the grid's BeforeCardCompressedStateChanged (a cancel keeps the state) and then AfterCardCompressedStateChanged.</summary>
+		public bool IsCardCompressed
+		{
+			get { return this.isCardCompressed; }
+			set
+			{
+				if (value == this.isCardCompressed)
+					return;
+				if (this.Grid != null && !this.Grid.OnBeforeCardCompressedStateChanged(this, value ? CardCompressedState.Compressed : CardCompressedState.Expanded))
+					return;
+				this.isCardCompressed = value;
+				if (this.Grid != null)
+					this.Grid.OnAfterCardCompressedStateChanged(this);
+			}
+		}
+		/// <summary>Expands each parent row up to the top.</summary>
+		public void ExpandAncestors()
+		{
+			for (UltraGridRow parent = this.ParentRow; parent != null; parent = parent.ParentRow)
+				parent.Expanded = true;
+		}
 	}
 }

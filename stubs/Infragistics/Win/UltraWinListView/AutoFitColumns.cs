@@ -4,6 +4,7 @@ namespace Infragistics.Win.UltraWinListView
 	public enum AutoFitColumns
 	{
 		None,
-		ResizeAllColumns
+		ResizeAllColumns,
+		Default
 	}
 }

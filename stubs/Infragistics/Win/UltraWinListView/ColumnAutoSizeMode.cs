@@ -7,5 +7,10 @@ namespace Infragistics.Win.UltraWinListView
 		None,
 		AllItemsAndHeader,
 		VisibleItemsAndHeader,
+		Header = 4,
+		VisibleRows = 8,
+		AllRowsInView = 16,
+		AllItems = 32,
+		VisibleItems = 64,
 	}
 }

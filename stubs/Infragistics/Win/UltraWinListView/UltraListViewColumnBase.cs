@@ -1,5 +1,6 @@
 // Stand-in for the vendor control library (not its code): the base of the list view's columns (the main column and the sub-item columns).
 using System;
+using System.Collections;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinListView
@@ -30,6 +31,21 @@ namespace Infragistics.Win.UltraWinListView
 		{
 			get { return this.nullText; }
 			set { this.nullText = value ?? string.Empty; }
+		}
+
+		/// <summary>The header's text: Text, else the key.</summary>
+		public string TextResolved
+		{
+			get { return this.text.Length > 0 ? this.text : this.Key; }
+		}
+
+		/// <summary>Compares two items for sorting by this column (null: by value).</summary>
+		public IComparer SortComparer { get; set; }
+
+		/// <summary>Sizes the column (the stand-in: to its header and item texts, whatever the mode).</summary>
+		public void PerformAutoResize(ColumnAutoSizeMode autoSizeMode)
+		{
+			this.PerformAutoResize();
 		}
 
 		/// <summary>0 or less means the default width.</summary>

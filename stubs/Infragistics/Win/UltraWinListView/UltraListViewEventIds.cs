@@ -5,5 +5,6 @@ namespace Infragistics.Win.UltraWinListView
 	{
 		ColumnMoving,
 		ColumnMoved,
+		ItemCheckStateChanged,
 	}
 }

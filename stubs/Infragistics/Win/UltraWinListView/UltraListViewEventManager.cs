@@ -12,6 +12,24 @@ namespace Infragistics.Win.UltraWinListView
 			this.listView = listView;
 		}
 
+		private readonly System.Collections.Generic.HashSet<UltraListViewEventIds> disabled = new System.Collections.Generic.HashSet<UltraListViewEventIds>();
+
+		/// <summary>The event is not raised until Enable.</summary>
+		public void Disable(UltraListViewEventIds id)
+		{
+			this.disabled.Add(id);
+		}
+
+		public void Enable(UltraListViewEventIds id)
+		{
+			this.disabled.Remove(id);
+		}
+
+		public bool IsEnabled(UltraListViewEventIds id)
+		{
+			return !this.disabled.Contains(id);
+		}
+
 		public void FireEvent(UltraListViewEventIds id, EventArgs e)
 		{
 			if (id == UltraListViewEventIds.ColumnMoving)

@@ -13,6 +13,7 @@ namespace Infragistics.Win.UltraWinListView
 
 		public string Key { get; private set; }
 		public string Text { get; set; }
+		public object Tag { get; set; }
 		public bool Enabled { get; set; } = true;
 		public bool Visible { get; set; } = true;
 		public UltraListView Control { get; private set; }

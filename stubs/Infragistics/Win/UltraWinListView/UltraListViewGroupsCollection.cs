@@ -24,6 +24,12 @@ namespace Infragistics.Win.UltraWinListView
 			get { return this.groups[index]; }
 		}
 
+		/// <summary>Orders the groups with the comparer (it compares two groups).</summary>
+		public void Sort(IComparer comparer)
+		{
+			this.groups.Sort((x, y) => comparer.Compare(x, y));
+		}
+
 		public UltraListViewGroup Add(string key)
 		{
 			UltraListViewGroup group = new UltraListViewGroup(this.control, key);

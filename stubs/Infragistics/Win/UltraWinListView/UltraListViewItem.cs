@@ -22,6 +22,34 @@ namespace Infragistics.Win.UltraWinListView
 		}
 
 		public string Key { get; set; }
+
+		/// <summary>Whether the item is among the list view's selected items.</summary>
+		public bool IsSelected
+		{
+			get { return this.Control != null && this.Control.SelectedItems.Contains(this); }
+		}
+
+		/// <summary>The item's text: its value as text.</summary>
+		public string Text
+		{
+			get { return this.Value == null ? string.Empty : this.Value.ToString(); }
+		}
+
+		private System.Windows.Forms.CheckState checkState;
+
+		/// <summary>The item's check box state; a change raises the list view's ItemCheckStateChanged.</summary>
+		public System.Windows.Forms.CheckState CheckState
+		{
+			get { return this.checkState; }
+			set
+			{
+				if (this.checkState == value)
+					return;
+				this.checkState = value;
+				if (this.Control != null)
+					this.Control.OnItemCheckStateChanged(this);
+			}
+		}
 		public Appearance Appearance { get; set; } = new Appearance();
 		public bool Enabled { get; set; } = true;
 		public bool Visible { get; set; } = true;
@@ -30,6 +58,16 @@ namespace Infragistics.Win.UltraWinListView
 
 		/// <summary>The list view the item was added to.</summary>
 		public UltraListView Control { get; internal set; }
+
+		/// <summary>Whether the item's text is being edited (BeginEdit).</summary>
+		public bool IsInEditMode { get; internal set; }
+
+		/// <summary>Puts the item into edit mode (raising the list view's ItemEnteringEditMode).</summary>
+		public void BeginEdit()
+		{
+			if (this.Control != null && !this.IsInEditMode)
+				this.IsInEditMode = this.Control.EnterEditMode(this);
+		}
 
 		public UltraListViewSubItemsCollection SubItems
 		{

@@ -8,6 +8,15 @@ namespace Infragistics.Win.UltraWinListView
 	{
 		private readonly List<UltraListViewItem> items = new List<UltraListViewItem>();
 
+		/// <summary>The list view whose selection this is: a change raises its ItemSelectionChanged.</summary>
+		internal UltraListView Owner { get; set; }
+
+		private void OnChanged()
+		{
+			if (this.Owner != null)
+				this.Owner.OnItemSelectionChanged();
+		}
+
 		public int Count
 		{
 			get { return this.items.Count; }
@@ -21,12 +30,16 @@ namespace Infragistics.Win.UltraWinListView
 		public void Add(UltraListViewItem item)
 		{
 			if (!this.items.Contains(item))
+			{
 				this.items.Add(item);
+				this.OnChanged();
+			}
 		}
 
 		public void Remove(UltraListViewItem item)
 		{
-			this.items.Remove(item);
+			if (this.items.Remove(item))
+				this.OnChanged();
 		}
 
 		public bool Contains(UltraListViewItem item)
@@ -36,7 +49,10 @@ namespace Infragistics.Win.UltraWinListView
 
 		public void Clear()
 		{
+			if (this.items.Count == 0)
+				return;
 			this.items.Clear();
+			this.OnChanged();
 		}
 
 		public IEnumerator<UltraListViewItem> GetEnumerator()

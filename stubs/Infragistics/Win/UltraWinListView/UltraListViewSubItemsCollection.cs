@@ -27,10 +27,20 @@ namespace Infragistics.Win.UltraWinListView
 				UltraListViewSubItem subItem;
 				if (!this.subItems.TryGetValue(column, out subItem))
 				{
-					subItem = new UltraListViewSubItem { Item = this.item, Column = column };
 					int index = this.GivenValueIndex(column);
-					if (index >= 0)
-						subItem.Value = this.item.SubItemValues[index];
+					// A sub-item given as such (rather than a value) is the column's sub-item.
+					subItem = index >= 0 ? this.item.SubItemValues[index] as UltraListViewSubItem : null;
+					if (subItem != null)
+					{
+						subItem.Item = this.item;
+						subItem.Column = column;
+					}
+					else
+					{
+						subItem = new UltraListViewSubItem { Item = this.item, Column = column };
+						if (index >= 0)
+							subItem.Value = this.item.SubItemValues[index];
+					}
 					this.subItems.Add(column, subItem);
 				}
 				return subItem;

@@ -7,5 +7,9 @@ namespace Infragistics.Win.UltraWinLiveTileView
 		Fill,
 		No,
 		Default,
+		Expanded,
+		Automatic,
+		Full,
+		Proportion,
 	}
 }

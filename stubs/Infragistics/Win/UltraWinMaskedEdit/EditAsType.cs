@@ -6,6 +6,10 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 		UseSpecifiedMask,
 		Time,
 		DateTime,
-		String
+		String,
+		Numeric,
+		DependsOnMask,
+		UInteger,
+		Double
 	}
 }

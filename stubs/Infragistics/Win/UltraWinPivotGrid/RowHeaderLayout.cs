@@ -6,5 +6,6 @@ namespace Infragistics.Win.UltraWinPivotGrid
 		Standard,
 		Compact,
 		SuperCompact,
+		Stairstep,
 	}
 }

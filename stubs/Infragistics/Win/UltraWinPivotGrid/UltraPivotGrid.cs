@@ -8,6 +8,12 @@ namespace Infragistics.Win.UltraWinPivotGrid
 {
 	public class UltraPivotGrid : UltraControlBase, ISelectionManager
 	{
+		/// <summary>The stand-in pivot grid selects through its own strategies, not through this call.</summary>
+		bool ISelectionManager.SelectItem(ISelectableItem item, bool clearExistingSelection)
+		{
+			return false;
+		}
+
 		private PivotGridData data;
 		private Selection selection;
 		private SortedColumnsCollection sortedColumns;

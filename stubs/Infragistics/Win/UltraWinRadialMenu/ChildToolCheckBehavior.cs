@@ -7,5 +7,9 @@ namespace Infragistics.Win.UltraWinRadialMenu
 		None,
 		Triggerable,
 		SpecifiedTool,
+		AlwaysOn,
+		RadioButton,
+		SingleChildToolCheck,
+		RadioCheck,
 	}
 }

@@ -6,5 +6,7 @@ namespace Infragistics.Win.UltraWinRadialMenu
 		Default,
 		DrillDown,
 		FlyOut,
+		Explicit,
+		ColorWell,
 	}
 }

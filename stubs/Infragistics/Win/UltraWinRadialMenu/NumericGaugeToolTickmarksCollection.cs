@@ -5,5 +5,12 @@ namespace Infragistics.Win.UltraWinRadialMenu
 {
 	public class NumericGaugeToolTickmarksCollection : Collection<NumericGaugeToolTickmark>
 	{
+		/// <summary>Adds a tick mark at the value and returns it.</summary>
+		public NumericGaugeToolTickmark Add(int value)
+		{
+			NumericGaugeToolTickmark tickmark = new NumericGaugeToolTickmark(value);
+			this.Add(tickmark);
+			return tickmark;
+		}
 	}
 }

@@ -6,5 +6,9 @@ namespace Infragistics.Win.UltraWinRadialMenu
 		ToolClick,
 		ListToolSelectedValueChanged,
 		ListToolSelectedValueCommitted,
+		ToolCheckedChanging,
+		ToolCheckedChanged,
+		ToolValueChanged,
+		CenterButtonClick,
 	}
 }

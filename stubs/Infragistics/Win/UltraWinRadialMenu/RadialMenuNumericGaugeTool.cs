@@ -21,6 +21,20 @@ namespace Infragistics.Win.UltraWinRadialMenu
 			get { return this.tickmarks; }
 		}
 
-		public int Value { get; set; }
+		private int value;
+
+		/// <summary>A change raises the menu's ToolValueChanged.</summary>
+		public int Value
+		{
+			get { return this.value; }
+			set
+			{
+				if (this.value == value)
+					return;
+				this.value = value;
+				if (this.RadialMenu != null)
+					this.RadialMenu.FireEvent(RadialMenuEventIds.ToolValueChanged, new RadialMenuToolValueChangedEventArgs(this));
+			}
+		}
 	}
 }

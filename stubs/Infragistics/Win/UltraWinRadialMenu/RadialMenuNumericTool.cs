@@ -13,5 +13,8 @@ namespace Infragistics.Win.UltraWinRadialMenu
 		public RadialMenuNumericTool(string key) : base(key)
 		{
 		}
+
+		/// <summary>The number picked (kept as set).</summary>
+		public int Value { get; set; }
 	}
 }

@@ -34,7 +34,28 @@ namespace Infragistics.Win.UltraWinRadialMenu
 		public bool Visible { get; set; } = true;
 		public int VisiblePosition { get; set; } = -1;
 		public bool Checkable { get; set; }
-		public bool Checked { get; set; }
+		private bool isChecked;
+
+		/// <summary>A change asks the menu's ToolCheckedChanging (which may cancel it) and then raises ToolCheckedChanged.</summary>
+		public bool Checked
+		{
+			get { return this.isChecked; }
+			set
+			{
+				if (this.isChecked == value)
+					return;
+				if (this.RadialMenu != null)
+				{
+					RadialMenuToolCheckedChangingEventArgs changing = new RadialMenuToolCheckedChangingEventArgs(this);
+					this.RadialMenu.FireEvent(RadialMenuEventIds.ToolCheckedChanging, changing);
+					if (changing.Cancel)
+						return;
+				}
+				this.isChecked = value;
+				if (this.RadialMenu != null)
+					this.RadialMenu.FireEvent(RadialMenuEventIds.ToolCheckedChanged, new RadialMenuToolCheckedChangedEventArgs(this));
+			}
+		}
 		public ChildToolRelativeOrigin ChildToolRelativeOrigin { get; set; }
 		public ChildToolCheckBehavior ChildToolCheckBehavior { get; set; }
 		public ChildToolDisplayStyle ChildToolDisplayStyle { get; set; }
@@ -90,6 +111,40 @@ namespace Infragistics.Win.UltraWinRadialMenu
 			return false;
 		}
 
+		/// <summary>The first tool below this one (depth first) with the key; null when there is none.</summary>
+		public RadialMenuTool FindToolByKey(string key)
+		{
+			if (this.tools == null)
+				return null;
+			foreach (RadialMenuTool child in this.tools)
+			{
+				if (child.Key == key)
+					return child;
+				RadialMenuTool found = child.FindToolByKey(key);
+				if (found != null)
+					return found;
+			}
+			return null;
+		}
+
+		/// <summary>The topmost tool above this one (the tool itself when it has no parent).</summary>
+		public RadialMenuTool FindRootTool()
+		{
+			RadialMenuTool tool = this;
+			while (tool.ParentTool != null)
+				tool = tool.ParentTool;
+			return tool;
+		}
+
+		/// <summary>The nearest tool above this one of the type; null when there is none.</summary>
+		public RadialMenuTool FindAncestor(Type type)
+		{
+			for (RadialMenuTool tool = this.ParentTool; tool != null; tool = tool.ParentTool)
+				if (type.IsInstanceOfType(tool))
+					return tool;
+			return null;
+		}
+
 		/// <summary>Opens the tool's level of the menu.</summary>
 		public void PerformDrillDown(bool animate)
 		{
@@ -97,9 +152,26 @@ namespace Infragistics.Win.UltraWinRadialMenu
 				this.RadialMenu.NavigateInto(this);
 		}
 
-		/// <summary>Raises the menu's ToolClick event for the tool.</summary>
+		/// <summary>Sets the check state; with fireEvents false the menu's check events are not raised.</summary>
+		public void SetChecked(bool value, bool fireEvents)
+		{
+			if (fireEvents)
+				this.Checked = value;
+			else
+				this.isChecked = value;
+		}
+
+		/// <summary>The child tool at LastToggledChildToolIndex (null when there is none).</summary>
+		public RadialMenuTool LastToggledChildTool
+		{
+			get { return this.tools != null && this.LastToggledChildToolIndex >= 0 && this.LastToggledChildToolIndex < this.tools.Count ? this.tools[this.LastToggledChildToolIndex] : null; }
+		}
+
+		/// <summary>Raises the menu's ToolClick event for the tool; a checkable tool's check state toggles first.</summary>
 		public void PerformToolClick()
 		{
+			if (this.Checkable)
+				this.Checked = !this.Checked;
 			if (this.RadialMenu != null)
 				this.RadialMenu.FireEvent(RadialMenuEventIds.ToolClick, new RadialMenuToolClickEventArgs(this));
 		}

@@ -40,6 +40,16 @@ namespace Infragistics.Win.UltraWinRadialMenu
 			return tool;
 		}
 
+		/// <summary>Adds a color tool of the note-taking kind: a tool with three color tools (fill, font and highlight color).</summary>
+		public RadialMenuTool AddOneNoteMxColorTool(string key)
+		{
+			RadialMenuTool tool = new RadialMenuTool(key);
+			tool.Tools.Add(new RadialMenuColorTool("Fill Color", System.Drawing.Color.Yellow));
+			tool.Tools.Add(new RadialMenuColorTool("Font Color", System.Drawing.Color.Red));
+			tool.Tools.Add(new RadialMenuColorTool("Highlight Color", System.Drawing.Color.Yellow));
+			return this.Add(tool);
+		}
+
 		public void Clear()
 		{
 			this.tools.Clear();

@@ -26,6 +26,17 @@ namespace Infragistics.Win.UltraWinRadialMenu
 		public event EventHandler<RadialMenuToolClickEventArgs> ToolClick;
 		public event EventHandler<RadialMenuListToolSelectedValueChangedEventArgs> ListToolSelectedValueChanged;
 		public event EventHandler<RadialMenuListToolSelectedValueCommittedEventArgs> ListToolSelectedValueCommitted;
+		public event EventHandler<RadialMenuToolCheckedChangingEventArgs> ToolCheckedChanging;
+		public event EventHandler<RadialMenuToolCheckedChangedEventArgs> ToolCheckedChanged;
+		public event EventHandler<RadialMenuToolValueChangedEventArgs> ToolValueChanged;
+		public event EventHandler<CenterButtonClickEventArgs> CenterButtonClick;
+
+		/// <summary>A click on the center button: it expands a collapsed menu (MenuExpanded) and collapses an expanded one (Collapse).</summary>
+		internal void ClickCenterButton()
+		{
+			this.Expanded = !this.Expanded;
+			this.FireEvent(RadialMenuEventIds.CenterButtonClick, new CenterButtonClickEventArgs(this.Expanded ? CenterButtonClickAction.MenuExpanded : CenterButtonClickAction.Collapse));
+		}
 
 		public UltraRadialMenu()
 		{
@@ -37,12 +48,20 @@ namespace Infragistics.Win.UltraWinRadialMenu
 				container.Add(this);
 		}
 
-		/// <summary>The tool whose level the menu shows; setting it joins the tool to the menu.</summary>
+		/// <summary>The tool whose level the menu shows; setting it joins the tool to the menu (null resets it to a new, empty center tool, which is also the menu's first center tool).</summary>
 		public RadialMenuTool CenterTool
 		{
-			get { return this.centerTool; }
+			get
+			{
+				// A menu always has a center tool: an empty one until the designer or the code gives one.
+				if (this.centerTool == null)
+					this.CenterTool = null;
+				return this.centerTool;
+			}
 			set
 			{
+				if (value == null)
+					value = new RadialMenuTool();
 				this.centerTool = value;
 				this.navigation.Clear();
 				if (value != null)
@@ -249,6 +268,22 @@ namespace Infragistics.Win.UltraWinRadialMenu
 				case RadialMenuEventIds.ListToolSelectedValueChanged:
 					if (this.ListToolSelectedValueChanged != null)
 						this.ListToolSelectedValueChanged(this, (RadialMenuListToolSelectedValueChangedEventArgs)e);
+					break;
+				case RadialMenuEventIds.ToolCheckedChanging:
+					if (this.ToolCheckedChanging != null)
+						this.ToolCheckedChanging(this, (RadialMenuToolCheckedChangingEventArgs)e);
+					break;
+				case RadialMenuEventIds.ToolCheckedChanged:
+					if (this.ToolCheckedChanged != null)
+						this.ToolCheckedChanged(this, (RadialMenuToolCheckedChangedEventArgs)e);
+					break;
+				case RadialMenuEventIds.ToolValueChanged:
+					if (this.ToolValueChanged != null)
+						this.ToolValueChanged(this, (RadialMenuToolValueChangedEventArgs)e);
+					break;
+				case RadialMenuEventIds.CenterButtonClick:
+					if (this.CenterButtonClick != null)
+						this.CenterButtonClick(this, (CenterButtonClickEventArgs)e);
 					break;
 				case RadialMenuEventIds.ListToolSelectedValueCommitted:
 					if (this.ListToolSelectedValueCommitted != null)

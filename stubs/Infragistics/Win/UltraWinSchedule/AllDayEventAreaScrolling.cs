@@ -6,6 +6,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		None,
 		ScrollButtons,
 		ScrollBars,
-		ScrollButtonsAndScrollBars
+		ScrollButtonsAndScrollBars,
+		Buttons,
+		VerticalAndHorizontal,
 	}
 }

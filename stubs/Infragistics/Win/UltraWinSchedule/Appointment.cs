@@ -14,6 +14,12 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		public DateTime StartDateTime { get; set; }
+
+		/// <summary>The day the appointment starts on.</summary>
+		public Day Day
+		{
+			get { return this.CalendarInfo != null ? this.CalendarInfo.GetDay(this.StartDateTime, true) : new Day(this.StartDateTime); }
+		}
 		public DateTime EndDateTime { get; set; }
 		public string Subject { get; set; }
 		public bool AllDayEvent { get; set; }
@@ -63,7 +69,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		public string OwnerKey { get; set; } = string.Empty;
 
 		/// <summary>The calendar the appointment was added to.</summary>
-		public UltraCalendarInfo CalendarInfo { get; internal set; }
+		public UltraCalendarInfo CalendarInfo { get; set; }
 
 		/// <summary>The owner of OwnerKey in the calendar (the owner set, before the appointment is added to one).</summary>
 		public Owner Owner

@@ -19,6 +19,18 @@ namespace Infragistics.Win.UltraWinSchedule
 			base.InsertItem(index, item);
 		}
 
+		/// <summary>Walks the appointments in order.</summary>
+		public new AppointmentSubsetEnumerator GetEnumerator()
+		{
+			return new AppointmentSubsetEnumerator(base.GetEnumerator());
+		}
+
+		/// <summary>The appointments as an array.</summary>
+		public Appointment[] All
+		{
+			get { return System.Linq.Enumerable.ToArray(this); }
+		}
+
 		/// <summary>Adds the appointment and returns it.</summary>
 		public new Appointment Add(Appointment appointment)
 		{

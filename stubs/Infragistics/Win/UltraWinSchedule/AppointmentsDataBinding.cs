@@ -23,7 +23,19 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>The calendar the appointments are made in.</summary>
 		internal UltraCalendarInfo CalendarInfo { get; set; }
 
-		public object DataSource { get; private set; }
+		private object dataSource;
+
+		/// <summary>The list bound (setting it makes the appointments again).</summary>
+		public object DataSource
+		{
+			get { return this.dataSource; }
+			set
+			{
+				this.dataSource = value;
+				this.Bind();
+			}
+		}
+
 		public string DataMember { get; private set; }
 
 		public string SubjectMember { get { return this.subjectMember; } set { this.subjectMember = value; this.Bind(); } }
@@ -43,7 +55,7 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		public void SetDataBinding(object dataSource, string dataMember)
 		{
-			this.DataSource = dataSource;
+			this.dataSource = dataSource;
 			this.DataMember = dataMember;
 			this.Bind();
 		}

@@ -3,6 +3,9 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public enum CalendarInfoEventIds
 	{
-		AfterSelectedAppointmentsChange
+		AfterSelectedAppointmentsChange,
+		AfterActiveDayChanged,
+		BeforeSelectedDateRangeChange,
+		BeforeAppointmentActivated
 	}
 }

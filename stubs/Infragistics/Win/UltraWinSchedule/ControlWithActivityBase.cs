@@ -12,6 +12,18 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>The owner whose appointments have the focus.</summary>
 		public Owner ActiveOwner { get; set; }
 
+		/// <summary>The owner whose part of the control is under the point (null in this base: the stand-in lays out no owners).</summary>
+		public virtual Owner OwnerFromPoint(System.Drawing.Point point)
+		{
+			return null;
+		}
+
+		/// <summary>The date and time under the point (null in this base).</summary>
+		public virtual System.DateTime? DateTimeFromPoint(System.Drawing.Point point)
+		{
+			return null;
+		}
+
 		protected virtual void OnAppointmentsDragging(AppointmentsDraggingEventArgs e)
 		{
 			if (this.AppointmentsDragging != null)

@@ -3,7 +3,8 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public enum DateButtonAction
 	{
-		ActivateDay = 0,
-		SelectDay = 1
+		None = 0,
+		ActivateDay = 1,
+		SelectDay = 2
 	}
 }

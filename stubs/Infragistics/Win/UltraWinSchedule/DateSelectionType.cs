@@ -3,9 +3,9 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public enum DateSelectionType
 	{
-		Default = 0,
-		Day = 1,
-		Week = 2,
-		Month = 3
+		Day = 0,
+		Week = 1,
+		Month = 2,
+		None = 3
 	}
 }

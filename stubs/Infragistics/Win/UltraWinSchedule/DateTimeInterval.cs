@@ -5,5 +5,9 @@ namespace Infragistics.Win.UltraWinSchedule
 	{
 		/// <summary>The text shown for the interval's header.</summary>
 		public string LabelText { get; set; }
+
+		/// <summary>The format of the dates in the interval's header (how it applies is HeaderTextFormatStyle's).</summary>
+		public string HeaderTextFormat { get; set; }
+		public TimelineViewHeaderTextFormatStyle HeaderTextFormatStyle { get; set; }
 	}
 }

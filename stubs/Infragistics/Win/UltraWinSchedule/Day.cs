@@ -11,5 +11,66 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		public DateTime Date { get; private set; }
+
+		/// <summary>The calendar the day belongs to, when it was had from one (its day of the week, week and month then come from it).</summary>
+		internal UltraCalendarInfo CalendarInfo { get; set; }
+
+		public bool Enabled { get; set; } = true;
+
+		private bool selected;
+
+		internal void Unselect()
+		{
+			this.selected = false;
+		}
+
+		/// <summary>Whether the day is selected: selecting it adds it to its calendar's selected date ranges, which raises the calendar's AfterSelectedDateRangeChange.</summary>
+		public bool Selected
+		{
+			get { return this.selected; }
+			set
+			{
+				if (this.selected == value)
+					return;
+				if (value && this.CalendarInfo != null)
+					this.CalendarInfo.OnBeforeSelectedDateRangeChange();
+				this.selected = value;
+				if (value && this.CalendarInfo != null)
+				{
+					// With single day selection the day replaces the days selected before.
+					if (this.CalendarInfo.SelectTypeDay == SelectType.Single)
+						this.CalendarInfo.ClearSelectedDays(this);
+					this.CalendarInfo.SelectedDateRanges.Add(this.Date, this.Date);
+					this.CalendarInfo.OnAfterSelectedDateRangeChange();
+				}
+			}
+		}
+
+		/// <summary>The day's number in its month.</summary>
+		public int DayNumber
+		{
+			get { return this.Date.Day; }
+		}
+
+		public DayOfWeek DayOfWeek
+		{
+			get { return this.CalendarInfo != null ? this.CalendarInfo.DaysOfWeek[this.Date.DayOfWeek] : new DayOfWeek(this.Date.DayOfWeek); }
+		}
+
+		public Month Month
+		{
+			get { return this.CalendarInfo != null ? this.CalendarInfo.GetMonth(this.Date.Year, this.Date.Month) : new Month(this.Date.Year, this.Date.Month); }
+		}
+
+		/// <summary>The week holding the day (starting on the current culture's first day of the week).</summary>
+		public Week Week
+		{
+			get
+			{
+				int back = ((int)this.Date.DayOfWeek - (int)System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek + 7) % 7;
+				DateTime first = this.Date.AddDays(-back);
+				return this.CalendarInfo != null ? this.CalendarInfo.GetWeek(first) : new Week(first);
+			}
+		}
 	}
 }

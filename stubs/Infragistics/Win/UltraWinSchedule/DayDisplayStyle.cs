@@ -3,7 +3,7 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public enum DayDisplayStyle
 	{
-		Default = 0,
+		None = 0,
 		AllDays = 1,
 		WorkDaysOnly = 2
 	}

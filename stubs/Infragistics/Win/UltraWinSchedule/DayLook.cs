@@ -3,9 +3,9 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public class DayLook
 	{
-		private Appearance appearance;
+		private AppearanceBase appearance;
 
-		public Appearance Appearance
+		public AppearanceBase Appearance
 		{
 			get { return this.appearance ?? (this.appearance = new Appearance()); }
 			set { this.appearance = value; }

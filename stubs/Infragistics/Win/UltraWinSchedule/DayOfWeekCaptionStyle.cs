@@ -3,7 +3,7 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public enum DayOfWeekCaptionStyle
 	{
-		Default = 0,
+		None = 0,
 		FirstLetter = 1,
 		ShortDescription = 2,
 		LongDescription = 3

@@ -3,9 +3,8 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public enum DayOfWeekDisplayStyle
 	{
-		Default = 0,
-		None = 1,
-		FirstRowOfMonths = 2,
-		AllMonths = 3
+		None = 0,
+		FirstRowOfMonths = 1,
+		AllMonths = 2
 	}
 }

@@ -6,5 +6,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		ShowAll,
 		OnePage,
 		SmoothAndScroll,
+		ViewDate,
+		TwoOrMoreGroupsPerPage,
+		DisplayPhysicalColumn,
 	}
 }

@@ -9,5 +9,9 @@ namespace Infragistics.Win.UltraWinSchedule
 		Grouped,
 		Overlapped,
 		ByOwner,
+		GroupByOwners,
+		TimeSlot,
+		Owner,
+		Date,
 	}
 }

@@ -3,7 +3,7 @@ using System.Collections.Generic;
 
 namespace Infragistics.Win.UltraWinSchedule
 {
-	public class DaysOfWeekCollection
+	public class DaysOfWeekCollection : IEnumerable<DayOfWeek>
 	{
 		private readonly Dictionary<System.DayOfWeek, DayOfWeek> items = new Dictionary<System.DayOfWeek, DayOfWeek>();
 
@@ -17,6 +17,18 @@ namespace Infragistics.Win.UltraWinSchedule
 					this.items[dayOfWeek] = item = new DayOfWeek(dayOfWeek);
 				return item;
 			}
+		}
+
+		/// <summary>The seven days, Sunday first.</summary>
+		public IEnumerator<DayOfWeek> GetEnumerator()
+		{
+			for (int day = 0; day < 7; day++)
+				yield return this[(System.DayOfWeek)day];
+		}
+
+		System.Collections.IEnumerator System.Collections.IEnumerable.GetEnumerator()
+		{
+			return this.GetEnumerator();
 		}
 
 		/// <summary>Every day of the week enabled and shown again.</summary>

@@ -5,5 +5,7 @@ namespace Infragistics.Win.UltraWinSchedule
 	{
 		Merged,
 		Separate,
+		BoldText,
+		Text,
 	}
 }

@@ -5,5 +5,6 @@ namespace Infragistics.Win.UltraWinSchedule
 	{
 		PrevNext,
 		OnlyOwnerHeader,
+		TwoLine,
 	}
 }

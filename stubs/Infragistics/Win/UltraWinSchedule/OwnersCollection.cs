@@ -20,6 +20,25 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 			item.CalendarInfo = this.calendarInfo;
 			base.InsertItem(index, item);
+			this.OnOwnersChanged();
+		}
+
+		protected override void RemoveItem(int index)
+		{
+			base.RemoveItem(index);
+			this.OnOwnersChanged();
+		}
+
+		protected override void ClearItems()
+		{
+			base.ClearItems();
+			this.OnOwnersChanged();
+		}
+
+		private void OnOwnersChanged()
+		{
+			if (this.calendarInfo != null)
+				this.calendarInfo.OnCalendarInfoChanged(new Infragistics.Shared.PropChangeInfo(this, PropertyIds.Owners));
 		}
 
 		public Owner Add(string key)

@@ -29,6 +29,14 @@ namespace Infragistics.Win.UltraWinSchedule
 			}
 		}
 
+		/// <summary>Adds a new project of the name starting on the date and returns it.</summary>
+		public Project Add(string name, System.DateTime startDate)
+		{
+			Project project = new Project { Name = name, StartDate = startDate };
+			this.Add(project);
+			return project;
+		}
+
 		public bool Exists(string key)
 		{
 			foreach (Project project in this)

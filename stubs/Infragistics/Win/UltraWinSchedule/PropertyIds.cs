@@ -17,6 +17,9 @@ namespace Infragistics.Win.UltraWinSchedule
 		TodayAppearance,
 		TrailingDayAppearance,
 		WeekAppearance,
-		WeekHeaderAppearance
+		WeekHeaderAppearance,
+		RecurringDateSettings,
+		Recurrence,
+		Owners
 	}
 }

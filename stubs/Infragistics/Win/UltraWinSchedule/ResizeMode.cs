@@ -5,6 +5,9 @@ namespace Infragistics.Win.UltraWinSchedule
 	{
 		Default = 0,
 		ChangeMonthDimensions = 1,
-		ChangeDaySize = 2
+		ChangeDaySize = 2,
+		Dynamic = 3,
+		Fixed = 4,
+		Height = 5
 	}
 }

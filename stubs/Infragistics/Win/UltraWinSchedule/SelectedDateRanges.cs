@@ -5,45 +5,16 @@ using System.Collections.Generic;
 
 namespace Infragistics.Win.UltraWinSchedule
 {
-	public class SelectedDateRanges : IEnumerable<DateRange>
+	public class SelectedDateRanges : SelectedDateRangeCollection
 	{
-		private readonly List<DateRange> ranges = new List<DateRange>();
-
 		internal SelectedDateRanges()
 		{
 		}
 
-		public int Count
+		/// <summary>Takes the date out of the selection: a range holding it is split around it.</summary>
+		public void Remove(DateTime date)
 		{
-			get { return this.ranges.Count; }
-		}
-
-		public DateRange this[int index]
-		{
-			get { return this.ranges[index]; }
-		}
-
-		/// <summary>Selects the days from the start's day to the end's day.</summary>
-		public DateRange Add(DateTime startDate, DateTime endDate)
-		{
-			DateRange range = new DateRange(startDate.Date, endDate.Date);
-			this.ranges.Add(range);
-			return range;
-		}
-
-		public void Clear()
-		{
-			this.ranges.Clear();
-		}
-
-		public IEnumerator<DateRange> GetEnumerator()
-		{
-			return this.ranges.GetEnumerator();
-		}
-
-		IEnumerator IEnumerable.GetEnumerator()
-		{
-			return this.GetEnumerator();
+			this.RemoveDate(date.Date);
 		}
 	}
 }

@@ -6,6 +6,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		Days,
 		Weeks,
 		Months,
-		Years
+		Years,
+		/// <summary>The same as Days.</summary>
+		Day = Days
 	}
 }

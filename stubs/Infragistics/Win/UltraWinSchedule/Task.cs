@@ -18,6 +18,10 @@ namespace Infragistics.Win.UltraWinSchedule
 		public System.DateTime StartDateTime { get; set; }
 		public System.TimeSpan Duration { get; set; }
 		public bool Milestone { get; set; }
+		public TaskConstraint Constraint { get; set; }
+
+		/// <summary>Whether the task's child tasks are shown.</summary>
+		public bool Expanded { get; set; }
 		public float PercentComplete { get; set; }
 		public System.DateTime Deadline { get; set; }
 

@@ -3,6 +3,13 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public enum TaskField
 	{
-		PredecessorDependencies
+		PredecessorDependencies,
+		PercentComplete,
+		Milestone,
+		Resources,
+		Dependencies,
+		Deadline,
+		Constraint,
+		RowNumber = 32
 	}
 }

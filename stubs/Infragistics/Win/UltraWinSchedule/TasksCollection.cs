@@ -24,6 +24,27 @@ namespace Infragistics.Win.UltraWinSchedule
 			get { return this.parent != null ? this.parent.CalendarInfo : this.calendarInfo; }
 		}
 
+		/// <summary>Expands every task of the list and their child tasks.</summary>
+		public void ExpandAll()
+		{
+			this.SetExpanded(true);
+		}
+
+		/// <summary>Collapses every task of the list and their child tasks.</summary>
+		public void CollapseAll()
+		{
+			this.SetExpanded(false);
+		}
+
+		private void SetExpanded(bool expanded)
+		{
+			foreach (Task task in this)
+			{
+				task.Expanded = expanded;
+				task.Tasks.SetExpanded(expanded);
+			}
+		}
+
 		/// <summary>A root task of the project with the key.</summary>
 		public Task Add(DateTime startDateTime, TimeSpan duration, string name, string projectKey)
 		{

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): the time slots of a day view, one for each half hour of the day.
+// Stand-in for the vendor control library (not its code): the time slots of a day view, one for each interval of the day (the day view's TimeSlotInterval, half an hour by default).
 using System.Collections;
 using System.Collections.Generic;
 
@@ -9,9 +9,16 @@ namespace Infragistics.Win.UltraWinSchedule
 		private readonly List<TimeSlot> slots = new List<TimeSlot>();
 
 		internal TimeSlotsCollection()
+			: this(null)
 		{
-			for (int minutes = 0; minutes < 24 * 60; minutes += 30)
-				this.slots.Add(new TimeSlot(System.TimeSpan.FromMinutes(minutes), System.TimeSpan.FromMinutes(minutes + 30)));
+		}
+
+		/// <summary>The slots of the day view (each knows its view).</summary>
+		internal TimeSlotsCollection(UltraDayView dayView)
+		{
+			int length = dayView != null ? (int)dayView.TimeSlotInterval : 30;
+			for (int minutes = 0; minutes < 24 * 60; minutes += length)
+				this.slots.Add(new TimeSlot(System.TimeSpan.FromMinutes(minutes), System.TimeSpan.FromMinutes(minutes + length)) { DayView = dayView });
 		}
 
 		public int Count

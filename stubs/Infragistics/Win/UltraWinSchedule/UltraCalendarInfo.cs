@@ -33,6 +33,42 @@ namespace Infragistics.Win.UltraWinSchedule
 		public CalendarInfoEventManager EventManager { get; } = new CalendarInfoEventManager();
 		public SelectedDateRanges SelectedDateRanges { get; } = new SelectedDateRanges();
 
+		/// <summary>Raised after days were selected (by a day's Selected).</summary>
+		public event System.EventHandler AfterSelectedDateRangeChange;
+
+		/// <summary>Clears the selected date ranges and the selection of the calendar's days but the one given.</summary>
+		internal void ClearSelectedDays(Day keep)
+		{
+			this.SelectedDateRanges.Clear();
+			foreach (Day day in this.days.Values)
+				if (day != keep)
+					day.Unselect();
+		}
+
+		/// <summary>Raised before days are selected (by a day's Selected).</summary>
+		public event BeforeSelectedDateRangeChangeEventHandler BeforeSelectedDateRangeChange;
+
+		internal void OnBeforeSelectedDateRangeChange()
+		{
+			if (this.EventManager.IsEnabled(CalendarInfoEventIds.BeforeSelectedDateRangeChange) && this.BeforeSelectedDateRangeChange != null)
+				this.BeforeSelectedDateRangeChange(this, new BeforeSelectedDateRangeChangeEventArgs());
+		}
+
+		/// <summary>Raised when a property of the calendar info or of its sub-objects changed (the stand-in raises it for changes of its owners collection).</summary>
+		public event CalendarInfoChangedEventHandler CalendarInfoChanged;
+
+		internal void OnCalendarInfoChanged(Infragistics.Shared.PropChangeInfo propChange)
+		{
+			if (this.CalendarInfoChanged != null)
+				this.CalendarInfoChanged(this, new CalendarInfoChangedEventArgs(propChange));
+		}
+
+		internal void OnAfterSelectedDateRangeChange()
+		{
+			if (this.AfterSelectedDateRangeChange != null)
+				this.AfterSelectedDateRangeChange(this, System.EventArgs.Empty);
+		}
+
 		public SelectedAppointmentsCollection SelectedAppointments
 		{
 			get { return this.selectedAppointments; }
@@ -141,6 +177,104 @@ namespace Infragistics.Win.UltraWinSchedule
 				this.BeforeDisplayAppointmentRecurrenceDialog(this, new DisplayAppointmentRecurrenceDialogEventArgs(appointment, appointment.Recurrence != null || appointment.RecurringAppointmentRoot != null));
 		}
 
+		/// <summary>Adds a new appointment for the times and shows it as DisplayAppointmentDialog(appointment) does.</summary>
+		public void DisplayAppointmentDialog(System.DateTime startDateTime, System.DateTime endDateTime, bool allDayEvent)
+		{
+			Appointment appointment = new Appointment(startDateTime, endDateTime) { AllDayEvent = allDayEvent };
+			this.Appointments.Add(appointment);
+			this.DisplayAppointmentDialog(appointment);
+		}
+
+		/// <summary>The first day of the week (by FirstDayOfWeek, else the culture's) that holds the date.</summary>
+		public System.DateTime GetDateForFirstDayOfWeek(System.DateTime date)
+		{
+			System.DayOfWeek first = this.FirstDayOfWeek == FirstDayOfWeek.Default
+				? System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek
+				: (System.DayOfWeek)(int)this.FirstDayOfWeek;
+			int back = ((int)date.DayOfWeek - (int)first + 7) % 7;
+			return date.Date.AddDays(-back);
+		}
+
+		/// <summary>Writes the owners and appointments to the stream (as XML).</summary>
+		public void Save(System.IO.Stream stream, CalendarInfoCategories categories)
+		{
+			System.Xml.Linq.XElement root = new System.Xml.Linq.XElement("CalendarInfo");
+			if ((categories & CalendarInfoCategories.Owners) != 0)
+				foreach (Owner owner in this.Owners)
+					root.Add(new System.Xml.Linq.XElement("Owner", new System.Xml.Linq.XAttribute("Key", owner.Key), new System.Xml.Linq.XAttribute("Name", owner.Name ?? string.Empty), new System.Xml.Linq.XAttribute("Visible", owner.Visible)));
+			if ((categories & CalendarInfoCategories.Appointments) != 0)
+				foreach (Appointment appointment in this.Appointments)
+					root.Add(new System.Xml.Linq.XElement("Appointment",
+						new System.Xml.Linq.XAttribute("Start", appointment.StartDateTime.ToString("o")),
+						new System.Xml.Linq.XAttribute("End", appointment.EndDateTime.ToString("o")),
+						new System.Xml.Linq.XAttribute("AllDay", appointment.AllDayEvent),
+						new System.Xml.Linq.XAttribute("Owner", appointment.OwnerKey ?? string.Empty),
+						new System.Xml.Linq.XAttribute("Subject", appointment.Subject ?? string.Empty)));
+			// The stream may hold more after this (the calendar look): the element is written on one line.
+			byte[] bytes = System.Text.Encoding.UTF8.GetBytes(root.ToString(System.Xml.Linq.SaveOptions.DisableFormatting) + "\n");
+			stream.Write(bytes, 0, bytes.Length);
+		}
+
+		/// <summary>Reads what Save wrote (one line of the stream), replacing the owners and appointments.</summary>
+		public void Load(System.IO.Stream stream, CalendarInfoCategories categories)
+		{
+			System.Xml.Linq.XElement root = System.Xml.Linq.XElement.Parse(ReadLine(stream));
+			if ((categories & CalendarInfoCategories.Appointments) != 0)
+				this.Appointments.Clear();
+			if ((categories & CalendarInfoCategories.Owners) != 0)
+			{
+				this.Owners.Clear();
+				foreach (System.Xml.Linq.XElement e in root.Elements("Owner"))
+					this.Owners.Add((string)e.Attribute("Key"), (string)e.Attribute("Name")).Visible = (bool)e.Attribute("Visible");
+			}
+			if ((categories & CalendarInfoCategories.Appointments) != 0)
+				foreach (System.Xml.Linq.XElement e in root.Elements("Appointment"))
+					this.Appointments.Add(new Appointment(System.DateTime.Parse((string)e.Attribute("Start"), null, System.Globalization.DateTimeStyles.RoundtripKind), System.DateTime.Parse((string)e.Attribute("End"), null, System.Globalization.DateTimeStyles.RoundtripKind))
+					{
+						AllDayEvent = (bool)e.Attribute("AllDay"),
+						OwnerKey = (string)e.Attribute("Owner"),
+						Subject = (string)e.Attribute("Subject")
+					});
+		}
+
+		internal static string ReadLine(System.IO.Stream stream)
+		{
+			System.Collections.Generic.List<byte> bytes = new System.Collections.Generic.List<byte>();
+			int b;
+			while ((b = stream.ReadByte()) >= 0 && b != '\n')
+				bytes.Add((byte)b);
+			return System.Text.Encoding.UTF8.GetString(bytes.ToArray());
+		}
+
+		/// <summary>Writes the appointments to the stream as an iCalendar (RFC 5545) calendar of events.</summary>
+		public static void ExportICalendar(Appointment[] appointments, System.IO.Stream stream)
+		{
+			System.IO.StreamWriter writer = new System.IO.StreamWriter(stream, new System.Text.UTF8Encoding(false));
+			writer.NewLine = "\r\n";
+			writer.WriteLine("BEGIN:VCALENDAR");
+			writer.WriteLine("VERSION:2.0");
+			writer.WriteLine("PRODID:-//Samples//Schedule//EN");
+			foreach (Appointment appointment in appointments)
+			{
+				writer.WriteLine("BEGIN:VEVENT");
+				writer.WriteLine("UID:" + System.Guid.NewGuid().ToString());
+				if (appointment.AllDayEvent)
+				{
+					writer.WriteLine("DTSTART;VALUE=DATE:" + appointment.StartDateTime.ToString("yyyyMMdd"));
+					writer.WriteLine("DTEND;VALUE=DATE:" + appointment.EndDateTime.ToString("yyyyMMdd"));
+				}
+				else
+				{
+					writer.WriteLine("DTSTART:" + appointment.StartDateTime.ToString("yyyyMMdd'T'HHmmss"));
+					writer.WriteLine("DTEND:" + appointment.EndDateTime.ToString("yyyyMMdd'T'HHmmss"));
+				}
+				writer.WriteLine("SUMMARY:" + (appointment.Subject ?? string.Empty).Replace("\\", "\\\\").Replace(",", "\\,").Replace(";", "\\;"));
+				writer.WriteLine("END:VEVENT");
+			}
+			writer.WriteLine("END:VCALENDAR");
+			writer.Flush();
+		}
+
 		/// <summary>Raises BeforeDisplayAppointmentDialog; unless a handler cancels, shows the appointment in a modal dialog
 		/// (the stand-in's: its subject as title, its description, a Recurrence button).</summary>
 		public void DisplayAppointmentDialog(Appointment appointment)
@@ -222,7 +356,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			{
 				bool changed = (this.activeDay == null) != (value == null) || (value != null && value.Date != this.activeDay.Date);
 				this.activeDay = value;
-				if (changed && this.AfterActiveDayChanged != null)
+				if (changed && this.EventManager.IsEnabled(CalendarInfoEventIds.AfterActiveDayChanged) && this.AfterActiveDayChanged != null)
 					this.AfterActiveDayChanged(this, new AfterActiveDayChangedEventArgs(value));
 			}
 		}
@@ -247,6 +381,79 @@ namespace Infragistics.Win.UltraWinSchedule
 		public HolidaysCollection Holidays
 		{
 			get { return this.holidays; }
+		}
+
+		public FirstDayOfWeek FirstDayOfWeek { get; set; } = FirstDayOfWeek.Default;
+		public System.Globalization.CalendarWeekRule WeekRule { get; set; } = System.Globalization.CalendarWeekRule.FirstDay;
+		public SelectType SelectTypeDay { get; set; }
+
+		private DaysOfWeekCollection daysOfWeek = new DaysOfWeekCollection();
+		private DaysOfMonthCollection daysOfMonth = new DaysOfMonthCollection();
+		private DaysOfYearCollection daysOfYear = new DaysOfYearCollection();
+		private WeeksOfYearCollection weeksOfYear = new WeeksOfYearCollection();
+		private MonthsOfYearCollection monthsOfYear = new MonthsOfYearCollection();
+		private readonly System.Collections.Generic.Dictionary<System.DateTime, Day> days = new System.Collections.Generic.Dictionary<System.DateTime, Day>();
+		private readonly System.Collections.Generic.Dictionary<System.DateTime, Week> weeks = new System.Collections.Generic.Dictionary<System.DateTime, Week>();
+		private readonly System.Collections.Generic.Dictionary<int, Month> months = new System.Collections.Generic.Dictionary<int, Month>();
+		private readonly System.Collections.Generic.Dictionary<int, Year> years = new System.Collections.Generic.Dictionary<int, Year>();
+
+		public DaysOfWeekCollection DaysOfWeek { get { return this.daysOfWeek; } }
+		public DaysOfMonthCollection DaysOfMonth { get { return this.daysOfMonth; } }
+		public DaysOfYearCollection DaysOfYear { get { return this.daysOfYear; } }
+		public WeeksOfYearCollection WeeksOfYear { get { return this.weeksOfYear; } }
+		public MonthsOfYearCollection MonthsOfYear { get { return this.monthsOfYear; } }
+
+		/// <summary>The calendar's day of the date (made on first use when create is set, else null until then).</summary>
+		public Day GetDay(System.DateTime date, bool create)
+		{
+			Day day;
+			if (!this.days.TryGetValue(date.Date, out day) && create)
+				this.days[date.Date] = day = new Day(date) { CalendarInfo = this };
+			return day;
+		}
+
+		/// <summary>The calendar's week starting on the date (made on first use).</summary>
+		internal Week GetWeek(System.DateTime firstDate)
+		{
+			Week week;
+			if (!this.weeks.TryGetValue(firstDate.Date, out week))
+				this.weeks[firstDate.Date] = week = new Week(firstDate);
+			return week;
+		}
+
+		/// <summary>The calendar's month (made on first use).</summary>
+		internal Month GetMonth(int yearNumber, int monthNumber)
+		{
+			Month month;
+			if (!this.months.TryGetValue(yearNumber * 100 + monthNumber, out month))
+				this.months[yearNumber * 100 + monthNumber] = month = new Month(yearNumber, monthNumber);
+			return month;
+		}
+
+		/// <summary>The calendar's year (made on first use).</summary>
+		public Year GetYear(int yearNumber)
+		{
+			Year year;
+			if (!this.years.TryGetValue(yearNumber, out year))
+				this.years[yearNumber] = year = new Year(yearNumber);
+			return year;
+		}
+
+		/// <summary>Every day, week, month and year enabled again and the week settings back to their defaults.</summary>
+		public void Reset()
+		{
+			this.daysOfWeek = new DaysOfWeekCollection();
+			this.daysOfMonth = new DaysOfMonthCollection();
+			this.daysOfYear = new DaysOfYearCollection();
+			this.weeksOfYear = new WeeksOfYearCollection();
+			this.monthsOfYear = new MonthsOfYearCollection();
+			this.days.Clear();
+			this.weeks.Clear();
+			this.months.Clear();
+			this.years.Clear();
+			this.FirstDayOfWeek = FirstDayOfWeek.Default;
+			this.WeekRule = System.Globalization.CalendarWeekRule.FirstDay;
+			this.SelectTypeDay = SelectType.Default;
 		}
 	}
 }

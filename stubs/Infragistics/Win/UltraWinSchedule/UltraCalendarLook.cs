@@ -17,6 +17,29 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		public ViewStyle ViewStyle { get; set; }
 
+		private Appearance ownerHeaderAppearance;
+
+		public Appearance OwnerHeaderAppearance
+		{
+			get { return this.ownerHeaderAppearance ?? (this.ownerHeaderAppearance = new Appearance()); }
+			set { this.ownerHeaderAppearance = value; }
+		}
+
+		/// <summary>Writes the look's view style to the stream (one line).</summary>
+		public void Save(System.IO.Stream stream, CalendarLookCategories categories)
+		{
+			byte[] bytes = System.Text.Encoding.UTF8.GetBytes(this.ViewStyle.ToString() + "\n");
+			stream.Write(bytes, 0, bytes.Length);
+		}
+
+		/// <summary>Reads what Save wrote.</summary>
+		public void Load(System.IO.Stream stream, CalendarLookCategories categories)
+		{
+			string line = UltraCalendarInfo.ReadLine(stream);
+			if ((categories & CalendarLookCategories.ViewStyle) != 0 && line.Length > 0)
+				this.ViewStyle = (ViewStyle)System.Enum.Parse(typeof(ViewStyle), line);
+		}
+
 		public Outlook2007ColorSchemeCollection Outlook2007ColorSchemes { get; } = new Outlook2007ColorSchemeCollection();
 
 		private Appearance selectedAppointmentAppearance;
@@ -49,6 +72,22 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 			get { return this.alternateMonthDayAppearance ?? (this.alternateMonthDayAppearance = new Appearance()); }
 			set { this.alternateMonthDayAppearance = value; }
+		}
+
+		private Appearance allDayEventAppearance;
+
+		public Appearance AllDayEventAppearance
+		{
+			get { return this.allDayEventAppearance ?? (this.allDayEventAppearance = new Appearance()); }
+			set { this.allDayEventAppearance = value; }
+		}
+
+		private Appearance alternateMonthDayHeaderAppearance;
+
+		public Appearance AlternateMonthDayHeaderAppearance
+		{
+			get { return this.alternateMonthDayHeaderAppearance ?? (this.alternateMonthDayHeaderAppearance = new Appearance()); }
+			set { this.alternateMonthDayHeaderAppearance = value; }
 		}
 
 		private Appearance activeDayAppearance;
@@ -141,7 +180,19 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		private readonly System.Collections.Generic.Dictionary<System.DateTime, DayLook> dayLooks = new System.Collections.Generic.Dictionary<System.DateTime, DayLook>();
 		private readonly System.Collections.Generic.Dictionary<int, WeekLook> weekLooks = new System.Collections.Generic.Dictionary<int, WeekLook>();
-		private readonly System.Collections.Generic.Dictionary<System.DayOfWeek, DayOfWeekLook> daysOfWeekLook = new System.Collections.Generic.Dictionary<System.DayOfWeek, DayOfWeekLook>();
+		private DaysOfWeekLookCollection daysOfWeekLook = new DaysOfWeekLookCollection();
+
+		/// <summary>Resets the given appearances of every date's look.</summary>
+		public void ResetDateLooks(LookObjects lookObjects)
+		{
+			foreach (DayLook look in this.dayLooks.Values)
+			{
+				if ((lookObjects & LookObjects.DayAppearance) != 0)
+					look.Appearance = new Appearance();
+				if ((lookObjects & LookObjects.DayHeaderAppearance) != 0)
+					look.HeaderAppearance = new Appearance();
+			}
+		}
 
 		/// <summary>The look of the date; made when create is set, else null until then.</summary>
 		public DayLook GetDayLook(System.DateTime date, bool create)
@@ -161,13 +212,120 @@ namespace Infragistics.Win.UltraWinSchedule
 			return look;
 		}
 
-		/// <summary>The look of the day of the week (made on first use).</summary>
-		public DayOfWeekLook DaysOfWeekLook(System.DayOfWeek dayOfWeek)
+		/// <summary>The looks of the days of the week (each made on first use).</summary>
+		public DaysOfWeekLookCollection DaysOfWeekLook
 		{
-			DayOfWeekLook look;
-			if (!this.daysOfWeekLook.TryGetValue(dayOfWeek, out look))
-				this.daysOfWeekLook[dayOfWeek] = look = new DayOfWeekLook();
+			get { return this.daysOfWeekLook; }
+		}
+			private Appearance trailingDayAppearance;
+
+		public Appearance TrailingDayAppearance
+		{
+			get { return this.trailingDayAppearance ?? (this.trailingDayAppearance = new Appearance()); }
+			set { this.trailingDayAppearance = value; }
+		}
+
+		private Appearance todayAppearance;
+
+		public Appearance TodayAppearance
+		{
+			get { return this.todayAppearance ?? (this.todayAppearance = new Appearance()); }
+			set { this.todayAppearance = value; }
+		}
+
+		private Appearance monthHeaderAppearance;
+
+		public Appearance MonthHeaderAppearance
+		{
+			get { return this.monthHeaderAppearance ?? (this.monthHeaderAppearance = new Appearance()); }
+			set { this.monthHeaderAppearance = value; }
+		}
+
+		private Appearance monthDayAppearance;
+
+		public Appearance MonthDayAppearance
+		{
+			get { return this.monthDayAppearance ?? (this.monthDayAppearance = new Appearance()); }
+			set { this.monthDayAppearance = value; }
+		}
+
+		private Appearance monthAppearance;
+
+		public Appearance MonthAppearance
+		{
+			get { return this.monthAppearance ?? (this.monthAppearance = new Appearance()); }
+			set { this.monthAppearance = value; }
+		}
+
+		private Appearance dayWithActivityAppearance;
+
+		public Appearance DayWithActivityAppearance
+		{
+			get { return this.dayWithActivityAppearance ?? (this.dayWithActivityAppearance = new Appearance()); }
+			set { this.dayWithActivityAppearance = value; }
+		}
+
+		private Appearance alternateMonthHeaderAppearance;
+
+		public Appearance AlternateMonthHeaderAppearance
+		{
+			get { return this.alternateMonthHeaderAppearance ?? (this.alternateMonthHeaderAppearance = new Appearance()); }
+			set { this.alternateMonthHeaderAppearance = value; }
+		}
+
+		private Appearance alternateMonthAppearance;
+
+		public Appearance AlternateMonthAppearance
+		{
+			get { return this.alternateMonthAppearance ?? (this.alternateMonthAppearance = new Appearance()); }
+			set { this.alternateMonthAppearance = value; }
+		}
+
+		private DaysOfMonthLookCollection daysOfMonthLook = new DaysOfMonthLookCollection();
+		private DaysOfYearLookCollection daysOfYearLook = new DaysOfYearLookCollection();
+		private WeeksOfYearLookCollection weeksOfYearLook = new WeeksOfYearLookCollection();
+		private MonthsOfYearLookCollection monthsOfYearLook = new MonthsOfYearLookCollection();
+		private readonly System.Collections.Generic.Dictionary<int, MonthLook> monthLooks = new System.Collections.Generic.Dictionary<int, MonthLook>();
+		private readonly System.Collections.Generic.Dictionary<int, YearLook> yearLooks = new System.Collections.Generic.Dictionary<int, YearLook>();
+
+		public DaysOfMonthLookCollection DaysOfMonthLook { get { return this.daysOfMonthLook; } }
+		public DaysOfYearLookCollection DaysOfYearLook { get { return this.daysOfYearLook; } }
+		public WeeksOfYearLookCollection WeeksOfYearLook { get { return this.weeksOfYearLook; } }
+		public MonthsOfYearLookCollection MonthsOfYearLook { get { return this.monthsOfYearLook; } }
+
+		/// <summary>The look of the month of the year (made on first use).</summary>
+		public MonthLook GetMonthLook(int month, int year)
+		{
+			MonthLook look;
+			if (!this.monthLooks.TryGetValue(year * 100 + month, out look))
+				this.monthLooks[year * 100 + month] = look = new MonthLook();
 			return look;
+		}
+
+		/// <summary>The look of the year (made on first use).</summary>
+		public YearLook GetYearLook(int year)
+		{
+			YearLook look;
+			if (!this.yearLooks.TryGetValue(year, out look))
+				this.yearLooks[year] = look = new YearLook();
+			return look;
+		}
+
+		/// <summary>Every appearance and look back to its default (made afresh on next use).</summary>
+		public void Reset()
+		{
+			foreach (System.Reflection.FieldInfo field in typeof(UltraCalendarLook).GetFields(System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic))
+				if (field.FieldType == typeof(Appearance))
+					field.SetValue(this, null);
+			this.dayLooks.Clear();
+			this.weekLooks.Clear();
+			this.daysOfWeekLook = new DaysOfWeekLookCollection();
+			this.monthLooks.Clear();
+			this.yearLooks.Clear();
+			this.daysOfMonthLook = new DaysOfMonthLookCollection();
+			this.daysOfYearLook = new DaysOfYearLookCollection();
+			this.weeksOfYearLook = new WeeksOfYearLookCollection();
+			this.monthsOfYearLook = new MonthsOfYearLookCollection();
 		}
 	}
 }

@@ -4,6 +4,7 @@ namespace Infragistics.Win.UltraWinSchedule
 	public class UltraMonthViewSingle : UltraMonthViewSingleBase
 	{
 		public int VisibleWeeks { get; set; }
+		public WeekendDisplayStyleEnum WeekendDisplayStyle { get; set; }
 		public WeekHeaderDisplayStyle WeekHeaderDisplayStyle { get; set; }
 
 		public MonthViewSingle.UltraMonthViewSingleState CurrentState

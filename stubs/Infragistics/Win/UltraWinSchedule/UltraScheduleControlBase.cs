@@ -24,6 +24,24 @@ namespace Infragistics.Win.UltraWinSchedule
 			set { this.calendarLook = value; }
 		}
 
+		public bool UseAppStyling { get; set; } = true;
+
+		/// <summary>Holds painting until EndUpdate (the stand-in repaints at EndUpdate).</summary>
+		public virtual void BeginUpdate()
+		{
+		}
+
+		public virtual void EndUpdate()
+		{
+			this.Invalidate();
+		}
+
+		/// <summary>The filter that may draw the control's elements itself (kept; the stand-in draws plainly).</summary>
+		public IUIElementDrawFilter DrawFilter { get; set; }
+
+		/// <summary>The filter that may change the control's element tree (kept; the stand-in makes the elements of its month view only).</summary>
+		public IUIElementCreationFilter CreationFilter { get; set; }
+
 		public void BeginInit()
 		{
 		}

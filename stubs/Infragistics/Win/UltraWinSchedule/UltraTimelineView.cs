@@ -10,6 +10,17 @@ namespace Infragistics.Win.UltraWinSchedule
 		public DefaultableBoolean OwnerHeadersVisible { get; set; }
 		public int ColumnWidth { get; set; }
 		public DateTimeInterval PrimaryInterval { get; set; }
+		public TimelineViewColumnSizing ColumnSizing { get; set; }
+		public TimelineViewOwnerSizing OwnerSizing { get; set; }
+		public TextOrientationInfo OwnerHeaderTextOrientation { get; set; }
+
+		/// <summary>The date and time scrolled into view (kept; the stand-in draws no timeline).</summary>
+		public System.DateTime? DateTimeInView { get; private set; }
+
+		public void EnsureDateTimeVisible(System.DateTime dateTime)
+		{
+			this.DateTimeInView = dateTime;
+		}
 
 		public DateTimeIntervalsCollection AdditionalIntervals
 		{

@@ -9,6 +9,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		Office2003,
 		Standard,
 		Office2000,
-		VisualStudio2005
+		VisualStudio2005,
+		Office2013
 	}
 }

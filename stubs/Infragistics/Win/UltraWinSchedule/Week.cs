@@ -16,5 +16,6 @@ namespace Infragistics.Win.UltraWinSchedule
 		public DateTime FirstDate { get; private set; }
 		public int WeekNumber { get; private set; }
 		public Year Year { get; private set; }
+		public bool Enabled { get; set; } = true;
 	}
 }

@@ -5,5 +5,7 @@ namespace Infragistics.Win.UltraWinSchedule
 	{
 		None,
 		AllWeeks,
+		AbbreviatedName,
+		MonthAndWeekNumber,
 	}
 }

@@ -9,5 +9,6 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		public int YearNumber { get; private set; }
+		public bool Enabled { get; set; } = true;
 	}
 }

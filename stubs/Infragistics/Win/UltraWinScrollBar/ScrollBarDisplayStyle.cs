@@ -6,5 +6,6 @@ namespace Infragistics.Win.UltraWinScrollBar
 		Automatic,
 		Never,
 		Always,
+		NeverShowMobileOptimized,
 	}
 }

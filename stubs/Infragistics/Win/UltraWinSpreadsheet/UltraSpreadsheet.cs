@@ -29,6 +29,9 @@ namespace Infragistics.Win.UltraWinSpreadsheet
 			set { this.Implementation.Workbook = value; }
 		}
 
+		/// <summary>The adapter that lets the spreadsheet show charts, as set.</summary>
+		public SpreadsheetChartAdapter ChartAdapter { get; set; }
+
 		// Font metrics are measured on demand here, so there is nothing cached to drop.
 		internal void DirtyFontMetrics()
 		{

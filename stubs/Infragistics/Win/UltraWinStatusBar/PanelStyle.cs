@@ -6,6 +6,15 @@ namespace Infragistics.Win.UltraWinStatusBar
 		Default,
 		Text,
 		DateTime,
-		ResizeGrip
+		ResizeGrip,
+		CharacterPosition,
+		CursorPosition,
+		KeyState,
+		Progress,
+		MDIList,
+		Control,
+		Date,
+		Time,
+		ZoomSlider
 	}
 }

@@ -16,6 +16,10 @@ namespace Infragistics.Win.UltraWinStatusBar
 			this.Height = 23;
 		}
 
+		public ViewStyle ViewStyle { get; set; }
+		public Appearance PanelAppearance { get; set; } = new Appearance();
+		public Appearance Appearance { get; set; } = new Appearance();
+
 		public UltraStatusPanelsCollection Panels
 		{
 			get { return this.panels; }
@@ -35,8 +39,8 @@ namespace Infragistics.Win.UltraWinStatusBar
 			int x = 2;
 			foreach (UltraStatusPanel panel in this.panels)
 			{
-				string text = panel.Style == PanelStyle.DateTime ? System.DateTime.Now.ToShortDateString() : panel.Text;
-				if (string.IsNullOrEmpty(text))
+				string text = panel.DisplayText;
+				if (!panel.Visible || string.IsNullOrEmpty(text))
 					continue;
 				TextRenderer.DrawText(e.Graphics, text, this.Font, new Point(x, 4), this.ForeColor);
 				x += TextRenderer.MeasureText(text, this.Font).Width + 12;

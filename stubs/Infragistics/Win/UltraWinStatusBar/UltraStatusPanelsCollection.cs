@@ -12,6 +12,34 @@ namespace Infragistics.Win.UltraWinStatusBar
 			this.owner = owner;
 		}
 
+		/// <summary>Adds a new panel of the style and returns it.</summary>
+		public UltraStatusPanel Add(PanelStyle style)
+		{
+			UltraStatusPanel panel = new UltraStatusPanel { Style = style };
+			this.Add(panel);
+			return panel;
+		}
+
+		/// <summary>Adds a new panel of the key and style and returns it.</summary>
+		public UltraStatusPanel Add(string key, PanelStyle style)
+		{
+			UltraStatusPanel panel = new UltraStatusPanel { Key = key, Style = style };
+			this.Add(panel);
+			return panel;
+		}
+
+		/// <summary>The panel of the key (null when none has it).</summary>
+		public UltraStatusPanel this[string key]
+		{
+			get
+			{
+				foreach (UltraStatusPanel panel in this)
+					if (panel.Key == key)
+						return panel;
+				return null;
+			}
+		}
+
 		public void AddRange(UltraStatusPanel[] panels)
 		{
 			foreach (UltraStatusPanel panel in panels)

@@ -8,13 +8,32 @@ namespace Infragistics.Win.UltraWinTabControl
 {
 	public class UltraTabControl : UltraTabControlBase, ISupportInitialize
 	{
+		public System.Drawing.Size ImageSize { get; set; }
+		public System.Drawing.Color BackColorInternal { get; set; }
 		public Infragistics.Win.UltraWinTabs.TabLayoutStyle TabLayoutStyle { get; set; }
 		public Infragistics.Win.IUIElementDrawFilter DrawFilter { get; set; }
+		public System.Drawing.Size TabSize { get; set; }
+		public DefaultableBoolean UseHotTracking { get; set; }
+		public Appearance TabHeaderAreaAppearance { get; set; } = new Appearance();
+		public Appearance HotTrackAppearance { get; set; } = new Appearance();
+		public Appearance HotTrackCloseButtonAppearance { get; set; } = new Appearance();
 		public event ActiveTabChangedEventHandler ActiveTabChanged;
 		public event SelectedTabChangedEventHandler SelectedTabChanged;
 
 		/// <summary>Raised before another tab is selected; a handler can cancel the change.</summary>
 		public event SelectedTabChangingEventHandler SelectedTabChanging;
+
+		/// <summary>Raised before another tab becomes active (the stand-in's active tab is the selected one); a handler can cancel the change.</summary>
+		public event ActiveTabChangingEventHandler ActiveTabChanging;
+		public event PerformingActionEventHandler PerformingAction;
+		public event PerformedActionEventHandler PerformedAction;
+		public event TabMovingEventHandler TabMoving;
+		public event TabMovedEventHandler TabMoved;
+		public event TabScrollingEventHandler TabScrolling;
+		public event TabScrolledEventHandler TabScrolled;
+
+		/// <summary>Raised when the selected tab's page changes size with the control.</summary>
+		public event TabPageResizedEventHandler TabPageResized;
 
 		private const int HeaderHeight = 22;
 		private UltraTab selectedTab;
@@ -43,6 +62,42 @@ namespace Infragistics.Win.UltraWinTabControl
 		public DefaultableInteger SpaceBeforeTabs { get; set; }
 		public Infragistics.Win.UltraWinTabs.TextOrientation TextOrientation { get; set; }
 
+		// Settings of the tab area and its buttons (the stand-in keeps what is set; it draws one row of captions).
+		public bool AllowTabMoving { get; set; }
+		public DefaultableInteger InterTabSpacing { get; set; }
+		public Infragistics.Win.UltraWinTabs.ScrollArrowStyle ScrollArrowStyle { get; set; }
+		public UIElementButtonStyle ScrollButtonStyle { get; set; }
+		public Infragistics.Win.UltraWinTabs.TabCloseButtonAlignment TabCloseButtonAlignment { get; set; }
+		public Infragistics.Win.UltraWinTabs.TabCloseButtonVisibility TabCloseButtonVisibility { get; set; }
+		public int MinTabWidth { get; set; }
+		public int MaxTabWidth { get; set; }
+		public NavigationStyle NavigationStyle { get; set; }
+		public Infragistics.Win.UltraWinTabs.MultiRowSelectionStyle MultiRowSelectionStyle { get; set; }
+		public Appearance ActiveTabAppearance { get; set; } = new Appearance();
+		public Appearance CloseButtonAppearance { get; set; } = new Appearance();
+		public Appearance PressedCloseButtonAppearance { get; set; } = new Appearance();
+		public Appearance ScrollButtonAppearance { get; set; } = new Appearance();
+		public Appearance ScrollTrackAppearance { get; set; } = new Appearance();
+		public Appearance TabListButtonAppearance { get; set; } = new Appearance();
+
+		/// <summary>Whether the control draws with the system's themes (the stand-in's setting: UseOsThemes not False).</summary>
+		public bool UseOsThemesResolved
+		{
+			get { return this.UseOsThemes != DefaultableBoolean.False; }
+		}
+
+		/// <summary>Whether the tab layout style puts the tabs in more than one row.</summary>
+		public bool IsMultiRow
+		{
+			get
+			{
+				return this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowAutoSize
+					|| this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowTabsPerRow
+					|| this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowFixed
+					|| this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowSizeToFit;
+			}
+		}
+
 		public override UltraTabControlStyle StyleResolved
 		{
 			get { return this.Style; }
@@ -62,6 +117,13 @@ namespace Infragistics.Win.UltraWinTabControl
 			{
 				if (this.selectedTab == value)
 					return;
+				if (this.ActiveTabChanging != null)
+				{
+					ActiveTabChangingEventArgs activeChanging = new ActiveTabChangingEventArgs(value);
+					this.ActiveTabChanging(this, activeChanging);
+					if (activeChanging.Cancel)
+						return;
+				}
 				if (this.SelectedTabChanging != null)
 				{
 					SelectedTabChangingEventArgs changing = new SelectedTabChangingEventArgs(value);
@@ -80,12 +142,25 @@ namespace Infragistics.Win.UltraWinTabControl
 			}
 		}
 
+		/// <summary>Set between BeginInit and EndInit (the designer's setup).</summary>
+		private bool initializing;
+
 		internal void OnTabsChanged()
 		{
+			// During the designer's setup, and before the control is created (tabs added in code while the
+			// form is built), the first tab is taken as the selected one without events.
+			if (this.selectedTab == null && this.Tabs.Count > 0 && (this.initializing || !this.IsHandleCreated))
+				this.selectedTab = this.Tabs[0];
 			if (this.selectedTab == null && this.Tabs.Count > 0)
 				this.SelectedTab = this.Tabs[0];
 			else
 				this.ShowSelectedPage();
+			this.Invalidate();
+		}
+
+		internal void OnTabsCleared()
+		{
+			this.selectedTab = null;
 			this.Invalidate();
 		}
 
@@ -137,6 +212,8 @@ namespace Infragistics.Win.UltraWinTabControl
 		{
 			base.OnResize(e);
 			this.ShowSelectedPage();
+			if (this.TabPageResized != null && this.selectedTab != null && this.selectedTab.TabPage != null)
+				this.TabPageResized(this, new TabPageResizedEventArgs(this.selectedTab.TabPage));
 		}
 
 		protected override void OnPaint(PaintEventArgs e)
@@ -201,14 +278,27 @@ namespace Infragistics.Win.UltraWinTabControl
 
 		public void BeginInit()
 		{
+			this.initializing = true;
 		}
 
 		public void EndInit()
 		{
+			this.initializing = false;
 			this.ShowSelectedPage();
 		}
+		/// <summary>Batches changes until EndUpdate (the stand-in lays out at once, so nothing is held).</summary>
+		public void BeginUpdate()
+		{
+		}
+
+		public void EndUpdate()
+		{
+			this.ShowSelectedPage();
+		}
+
 		public int TabsPerRow { get; set; }
 		public int MaxVisibleTabRows { get; set; }
 		public DefaultableInteger InterRowSpacing { get; set; }
+		public System.Drawing.Size TabPadding { get; set; }
 	}
 }

@@ -18,5 +18,10 @@ namespace Infragistics.Win.UltraWinTabControl
 		Office2007TransperantOnGlass,
 		VisualStudio2008,
 		Office2007Ribbon,
+		Office12Mode,
+		VisioOffice2007,
+		FlatThin,
+		FlatThick,
+		Office2010Backstage,
 	}
 }

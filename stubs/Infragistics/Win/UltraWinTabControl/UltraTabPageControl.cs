@@ -5,5 +5,7 @@ namespace Infragistics.Win.UltraWinTabControl
 {
 	public class UltraTabPageControl : Panel
 	{
+		/// <summary>The tab whose page this is (set when the page is given to a tab).</summary>
+		public UltraTab Tab { get; internal set; }
 	}
 }

@@ -49,6 +49,31 @@ namespace Infragistics.Win.UltraWinTabControl
 			return tab;
 		}
 
+		/// <summary>Adds the tab (with a page of its own when it has none) and returns its index.</summary>
+		public int Add(UltraTab tab)
+		{
+			if (tab.TabPage == null)
+			{
+				tab.TabPage = new UltraTabPageControl();
+				this.owner.Controls.Add(tab.TabPage);
+			}
+			this.AddRange(new UltraTab[] { tab });
+			return this.tabs.Count - 1;
+		}
+
+		/// <summary>Removes every tab and its page; no tab is selected afterwards.</summary>
+		internal void Clear()
+		{
+			foreach (UltraTab tab in this.tabs)
+			{
+				if (tab.TabPage != null)
+					this.owner.Controls.Remove(tab.TabPage);
+				tab.TabControl = null;
+			}
+			this.tabs.Clear();
+			this.owner.OnTabsCleared();
+		}
+
 		public void AddRange(UltraTab[] tabs)
 		{
 			foreach (UltraTab tab in tabs)

@@ -12,5 +12,11 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		public string TextResolved { get; internal set; }
 
 		public MdiTabSettings Settings { get; } = new MdiTabSettings();
+
+		/// <summary>The MDI child form of the tab.</summary>
+		public System.Windows.Forms.Form Form { get; internal set; }
+
+		/// <summary>What a StoreTab handler keeps with the tab in a saved layout (the stand-in saves text).</summary>
+		public object PersistedInfo { get; set; }
 	}
 }

@@ -4,6 +4,9 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 	public class MdiTabGroup
 	{
 		public int Index { get; internal set; }
+
+		/// <summary>The group holding this one (none for a top-level group).</summary>
+		public MdiTabGroup Parent { get; internal set; }
 		public MdiTabSettings TabSettings { get; } = new MdiTabSettings();
 		public MdiTabGroupSettings Settings { get; } = new MdiTabGroupSettings();
 	}

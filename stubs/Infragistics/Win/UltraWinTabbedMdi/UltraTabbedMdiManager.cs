@@ -31,6 +31,74 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		}
 
 		public Form MdiParent { get; set; }
+
+		/// <summary>Whether the MDI children are shown as tabs.</summary>
+		public bool Enabled { get; set; } = true;
+
+		public event StoreTabEventHandler StoreTab;
+		public event RestoreTabEventHandler RestoreTab;
+
+		// The tab events (the stand-in keeps no tabs of its own: they are raised by whoever drives the tabs).
+		public event MdiTabContextMenuEventHandler InitializeContextMenu;
+		public event MdiTabEventHandler InitializeTab;
+		public event MdiTabGroupEventHandler InitializeTabGroup;
+		public event CancelableMdiTabEventHandler TabClosing;
+		public event MdiTabEventHandler TabClosed;
+		public event CancelableMdiTabEventHandler TabDragging;
+		public event MdiTabDroppedEventHandler TabDropped;
+		public event MdiTabDragOverEventHandler TabDragOver;
+		public event MdiTabGroupResizingEventHandler TabGroupResizing;
+		public event MdiTabGroupResizedEventHandler TabGroupResized;
+		public event MdiTabGroupScrollingEventHandler TabGroupScrolling;
+		public event MdiTabGroupScrolledEventHandler TabGroupScrolled;
+		public event CancelableMdiTabEventHandler TabSelecting;
+		public event MdiTabEventHandler TabSelected;
+		public event MdiTabEventHandler TabDisplaying;
+		public event MdiTabEventHandler TabDisplayed;
+		public event MdiTabMovingEventHandler TabMoving;
+		public event MdiTabEventHandler TabMoved;
+		public event MdiSplitterDraggingEventHandler SplitterDragging;
+		public event MdiTabGroupEventHandler SplitterDragged;
+		public event MdiTabEventHandler TabActivated;
+
+		/// <summary>Saves the settings and, for each MDI child of the MdiParent, the PersistedInfo its StoreTab handler gives it (as text).</summary>
+		public void SaveAsBinary(System.IO.Stream stream)
+		{
+			System.IO.BinaryWriter writer = new System.IO.BinaryWriter(stream);
+			writer.Write(this.Enabled);
+			writer.Write((int)this.ViewStyle);
+			Form[] children = this.MdiParent != null ? this.MdiParent.MdiChildren : new Form[0];
+			writer.Write(children.Length);
+			for (int i = 0; i < children.Length; i++)
+			{
+				MdiTab tab = new MdiTab { Index = i, Form = children[i], TextResolved = children[i].Text };
+				if (this.StoreTab != null)
+					this.StoreTab(this, new StoreTabEventArgs(tab));
+				writer.Write(tab.PersistedInfo != null);
+				if (tab.PersistedInfo != null)
+					writer.Write(tab.PersistedInfo.ToString());
+			}
+			writer.Flush();
+		}
+
+		/// <summary>Loads what SaveAsBinary saved, raising RestoreTab for each saved tab.</summary>
+		public void LoadFromBinary(System.IO.Stream stream)
+		{
+			System.IO.BinaryReader reader = new System.IO.BinaryReader(stream);
+			this.Enabled = reader.ReadBoolean();
+			this.ViewStyle = (ViewStyle)reader.ReadInt32();
+			int count = reader.ReadInt32();
+			for (int i = 0; i < count; i++)
+			{
+				MdiTab tab = new MdiTab { Index = i };
+				if (reader.ReadBoolean())
+					tab.PersistedInfo = reader.ReadString();
+				RestoreTabEventArgs args = new RestoreTabEventArgs(tab);
+				if (this.RestoreTab != null)
+					this.RestoreTab(this, args);
+				tab.Form = args.Form;
+			}
+		}
 		public ViewStyle ViewStyle { get; set; }
 		public DefaultableBoolean AllowNestedTabGroups { get; set; }
 

@@ -18,6 +18,7 @@ namespace Infragistics.Win.UltraWinTabs
 		ThumbBar = Thumb,
 		NextPrevTab = NextPrevious,
 		NextPrevPage = NextPagePreviousPage,
+		NextPreviousPage = NextPagePreviousPage,
 		Previous = 32,
 		Next = 64,
 		First = 128,

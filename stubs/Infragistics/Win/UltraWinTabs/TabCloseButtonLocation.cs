@@ -6,6 +6,7 @@ namespace Infragistics.Win.UltraWinTabs
 		Default,
 		None,
 		HeaderArea,
-		Tab
+		Tab,
+		Tabs,
 	}
 }

@@ -7,6 +7,12 @@ namespace Infragistics.Win.UltraWinTabs
 		SingleRowJustified,
 		MultiRowAutoSize,
 		ScrollingAndDropdown,
-		SingleRowFixed
+		SingleRowFixed,
+		MultiRowTabsPerRow,
+		SingleRowTabsPerRow,
+		MultiRowFixed,
+		SingleRowAutoSize,
+		SingleRowSizeToFit,
+		MultiRowSizeToFit
 	}
 }

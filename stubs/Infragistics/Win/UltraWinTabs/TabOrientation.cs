@@ -11,5 +11,6 @@ namespace Infragistics.Win.UltraWinTabs
 		LeftBottom,
 		RightTop,
 		RightBottom,
+		LeftTopVertical,
 	}
 }

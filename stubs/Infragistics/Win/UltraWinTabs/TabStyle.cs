@@ -13,5 +13,7 @@ namespace Infragistics.Win.UltraWinTabs
 		VisualStudio2005,
 		Office2003,
 		Office2007Ribbon,
+		Office2003Ribbon,
+		Office2010,
 	}
 }

@@ -3,6 +3,7 @@ namespace Infragistics.Win.UltraWinToolbars
 {
 	public class FontListTool : TextBoxTool
 	{
+		public Infragistics.Win.DropDownStyle DropDownStyle { get; set; }
 		public FontListTool(string key) : base(key)
 		{
 		}

@@ -6,5 +6,6 @@ namespace Infragistics.Win.UltraWinToolbars
 		Default,
 		Standard,
 		Hidden,
+		List,
 	}
 }

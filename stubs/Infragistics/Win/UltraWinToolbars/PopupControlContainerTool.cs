@@ -6,6 +6,7 @@ namespace Infragistics.Win.UltraWinToolbars
 {
 	public class PopupControlContainerTool : PopupToolBase
 	{
+		public bool AllowTearaway { get; set; }
 		private ToolStripDropDown dropDown;
 
 		public PopupControlContainerTool(string key) : base(key)

@@ -4,6 +4,8 @@ namespace Infragistics.Win.UltraWinToolbars
 	public class PopupMenuSettings
 	{
 		public DefaultableBoolean IsSideStripVisible { get; set; }
+		public Appearance SideStripAppearance { get; set; } = new Appearance();
+		public int SideStripWidth { get; set; }
 		public PopupStyle PopupStyle { get; set; }
 	}
 }

@@ -17,6 +17,8 @@ namespace Infragistics.Win.UltraWinToolbars
 			this.ToolbarsManager.ShowPopup(this.Key, location);
 		}
 
+		public DropDownArrowStyle DropDownArrowStyle { get; set; }
+
 		public ToolsCollection Tools
 		{
 			get { return this.tools; }

@@ -85,6 +85,7 @@ namespace Infragistics.Win.UltraWinToolbars
 			set { this.fileMenuButtonHotTrackAppearance = value; }
 		}
 		public FileMenuStyle FileMenuStyle { get; set; }
+		public TabItemAreaDisplayStyle TabItemAreaDisplayStyle { get; set; }
 		public ApplicationMenu2010 ApplicationMenu2010 { get; } = new ApplicationMenu2010();
 	}
 }

@@ -10,8 +10,10 @@ namespace Infragistics.Win.UltraWinToolbars
 		public string KeyTip { get; set; }
 		public bool Visible { get; set; } = true;
 		public bool Enabled { get; set; } = true;
+		public bool Spring { get; set; }
 		public object Tag { get; set; }
 		public string ToolTipText { get; set; }
+		public string StatusText { get; set; }
 		public string ToolTipTitle { get; set; }
 		public string ToolTipTextFormatted { get; set; }
 		public string Category { get; set; }

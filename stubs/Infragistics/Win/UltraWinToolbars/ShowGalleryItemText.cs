@@ -8,5 +8,6 @@ namespace Infragistics.Win.UltraWinToolbars
 		InPreview,
 		InDropDown,
 		Always,
+		Both,
 	}
 }

@@ -11,5 +11,7 @@ namespace Infragistics.Win.UltraWinToolbars
 		public string ControlName { get; set; }
 
 		public System.Windows.Forms.Control Control { get; set; }
+		public string HeaderCaption { get; set; }
+		public DefaultableBoolean AutoActivateControl { get; set; }
 	}
 }

@@ -1,7 +1,7 @@
 // Stand-in for the vendor control library (not its code): base of the tools of a toolbars manager, keyed by Key.
 namespace Infragistics.Win.UltraWinToolbars
 {
-	public abstract class ToolBase
+	public abstract class ToolBase : Infragistics.Shared.SubObjectBase
 	{
 		private readonly SharedProps sharedProps = new SharedProps();
 		private readonly InstanceProps instanceProps = new InstanceProps();
@@ -44,6 +44,9 @@ namespace Infragistics.Win.UltraWinToolbars
 		public System.Drawing.Image CustomizedImage { get; set; }
 
 		public string ForceApplyResources { get; set; }
+
+		/// <summary>The popup menu the tool was last added to (null for a tool in no menu).</summary>
+		public PopupToolBase OwningMenu { get; internal set; }
 		public object Tag { get; set; }
 	}
 }

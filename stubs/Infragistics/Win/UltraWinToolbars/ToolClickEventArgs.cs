@@ -3,14 +3,11 @@ using System;
 
 namespace Infragistics.Win.UltraWinToolbars
 {
-	public class ToolClickEventArgs : EventArgs
+	public class ToolClickEventArgs : ToolEventArgs
 	{
-		public ToolClickEventArgs(ToolBase tool)
+		public ToolClickEventArgs(ToolBase tool) : base(tool)
 		{
-			this.Tool = tool;
 		}
-
-		public ToolBase Tool { get; private set; }
 
 		/// <summary>The list tool's item that was clicked (its selected item), null for other tools.</summary>
 		public ListToolItem ListToolItem

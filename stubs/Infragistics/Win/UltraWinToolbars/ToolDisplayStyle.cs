@@ -6,5 +6,7 @@ namespace Infragistics.Win.UltraWinToolbars
 		Default,
 		ImageAndText,
 		TextOnlyAlways,
+		TextOnlyInMenus,
+		ImageOnlyOnToolbars,
 	}
 }

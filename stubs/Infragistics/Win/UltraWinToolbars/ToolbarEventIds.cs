@@ -6,6 +6,9 @@ namespace Infragistics.Win.UltraWinToolbars
 		ToolClick,
 		ToolValueChanged,
 		BeforeToolDropdown,
-		AfterToolCloseup
+		AfterToolCloseup,
+		PropertyChanged,
+		AfterNavigation,
+		BeforeToolActivate
 	}
 }

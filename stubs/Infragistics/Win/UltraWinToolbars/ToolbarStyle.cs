@@ -8,5 +8,9 @@ namespace Infragistics.Win.UltraWinToolbars
 		Office2007,
 		Office2010,
 		Office2013,
+		ScenicRibbon,
+		WindowsVista,
+		OfficeXP,
+		VisualStudio2005,
 	}
 }

@@ -35,6 +35,7 @@ namespace Infragistics.Win.UltraWinToolbars
 		{
 			ToolBase tool = this.RootManager.Tools[key];
 			this.tools.Add(tool);
+			this.SetOwningMenu(tool);
 			return tool;
 		}
 
@@ -80,6 +81,7 @@ namespace Infragistics.Win.UltraWinToolbars
 			if (this.manager != null)
 				tool.ToolbarsManager = this.manager;
 			this.tools.Add(tool);
+			this.SetOwningMenu(tool);
 		}
 
 		public void AddRange(ToolBase[] tools)
@@ -92,7 +94,15 @@ namespace Infragistics.Win.UltraWinToolbars
 		public void AddToolRange(string[] keys)
 		{
 			foreach (string key in keys)
-				this.tools.Add(this.RootManager.Tools[key]);
+				this.AddTool(key);
+		}
+
+		/// <summary>A tool added to a popup menu's tools has that menu as its owning menu.</summary>
+		private void SetOwningMenu(ToolBase tool)
+		{
+			PopupToolBase menu = this.OwnerTool as PopupToolBase;
+			if (menu != null)
+				tool.OwningMenu = menu;
 		}
 
 		public IEnumerator<ToolBase> GetEnumerator()

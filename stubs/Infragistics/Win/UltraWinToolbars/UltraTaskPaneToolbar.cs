@@ -11,6 +11,18 @@ namespace Infragistics.Win.UltraWinToolbars
 		public int DockedContentExtent { get; set; }
 		public string HomeTaskPaneToolKey { get; set; }
 		public string SelectedTaskPaneToolKey { get; set; }
+
+		/// <summary>The task pane tool whose page shows (kept with SelectedTaskPaneToolKey).</summary>
+		public TaskPaneTool SelectedTaskPaneTool
+		{
+			get { return this.selectedTaskPaneTool; }
+			set
+			{
+				this.selectedTaskPaneTool = value;
+				this.SelectedTaskPaneToolKey = value == null ? null : value.Key;
+			}
+		}
+		private TaskPaneTool selectedTaskPaneTool;
 		public NavigationButtonStyle NavigationButtonStyle { get; set; }
 		public DefaultableBoolean ShowHomeButton { get; set; }
 	}

@@ -35,9 +35,24 @@ namespace Infragistics.Win.UltraWinToolbars
 			return toolbar;
 		}
 
+		/// <summary>Adds a toolbar (as AddRange does for several).</summary>
+		public void Add(UltraToolbar toolbar)
+		{
+			this.AddRange(new UltraToolbar[] { toolbar });
+		}
+
+		/// <summary>Adds the toolbars; their tools (and the tools of their popup menus) look the manager's tools up.</summary>
 		public void AddRange(UltraToolbar[] toolbars)
 		{
 			this.toolbars.AddRange(toolbars);
+			foreach (UltraToolbar toolbar in toolbars)
+			{
+				if (toolbar.NonInheritedTools.LookupManager == null)
+					toolbar.NonInheritedTools.LookupManager = this.Manager;
+				foreach (ToolBase tool in toolbar.NonInheritedTools)
+					if (tool.ToolbarsManager == null)
+						tool.ToolbarsManager = this.Manager;
+			}
 		}
 
 		public IEnumerator<UltraToolbar> GetEnumerator()

@@ -25,6 +25,7 @@ namespace Infragistics.Win.UltraWinToolbars
 
 		public int InitialResizeAreaExtent { get; set; }
 		public UltraToolbarsManager ToolbarsManager { get; set; }
+		public bool UseAppStyling { get; set; } = true;
 
 		/// <summary>The manager's toolbars docked at this area's edge are shown as a plain menu strip: a popup menu tool drops down its tools, any other tool raises the manager's ToolClick.</summary>
 		protected override void OnCreateControl()

@@ -8,6 +8,9 @@ namespace Infragistics.Win.UltraWinToolbars
 {
 	public class UltraToolbarsManager : Component, ISupportInitialize, IPopupItemProvider
 	{
+		/// <summary>Whether the toolbars use touch metrics (kept).</summary>
+		public DefaultableBoolean TouchEnabled { get; set; }
+
 		private readonly RootToolsCollection tools;
 		private readonly Ribbon ribbon;
 		private readonly UltraToolbarsCollection toolbars = new UltraToolbarsCollection();
@@ -25,7 +28,7 @@ namespace Infragistics.Win.UltraWinToolbars
 		}
 
 		/// <summary>Raised before the ribbon's application menu shows (its DropDown()).</summary>
-		public event System.EventHandler<BeforeApplicationMenu2010DisplayedEventArgs> BeforeApplicationMenu2010Displayed;
+		public event BeforeApplicationMenu2010DisplayedEventHandler BeforeApplicationMenu2010Displayed;
 
 		internal void OnBeforeApplicationMenu2010Displayed(BeforeApplicationMenu2010DisplayedEventArgs e)
 		{
@@ -35,20 +38,20 @@ namespace Infragistics.Win.UltraWinToolbars
 		public event ToolEventHandler ToolValueChanged;
 
 		// Ribbon, application menu and gallery events (the stand-in raises them where its ribbon's state changes in code).
-		public event EventHandler<BeforeRibbonTabSelectedEventArgs> BeforeRibbonTabSelected;
-		public event EventHandler<RibbonTabEventArgs> AfterRibbonTabSelected;
-		public event EventHandler<BeforeRibbonTabDropDownEventArgs> BeforeRibbonTabDropDown;
-		public event EventHandler<RibbonTabEventArgs> AfterRibbonTabDropDown;
-		public event EventHandler<RibbonTabEventArgs> AfterRibbonTabCloseUp;
-		public event EventHandler<BeforeRibbonGroupDropDownEventArgs> BeforeRibbonGroupDropDown;
-		public event EventHandler<RibbonGroupEventArgs> AfterRibbonGroupDropDown;
-		public event EventHandler<RibbonGroupEventArgs> AfterRibbonGroupCloseUp;
+		public event BeforeRibbonTabSelectedEventHandler BeforeRibbonTabSelected;
+		public event RibbonTabEventHandler AfterRibbonTabSelected;
+		public event BeforeRibbonTabDropDownEventHandler BeforeRibbonTabDropDown;
+		public event RibbonTabEventHandler AfterRibbonTabDropDown;
+		public event RibbonTabEventHandler AfterRibbonTabCloseUp;
+		public event BeforeRibbonGroupDropDownEventHandler BeforeRibbonGroupDropDown;
+		public event RibbonGroupEventHandler AfterRibbonGroupDropDown;
+		public event RibbonGroupEventHandler AfterRibbonGroupCloseUp;
 		public event CancelEventHandler BeforeApplicationMenuDropDown;
 		public event EventHandler AfterApplicationMenuDropDown;
 		public event EventHandler AfterApplicationMenuCloseUp;
-		public event EventHandler<BeforeToolbarListDropdownEventArgs> BeforeToolbarListDropdown;
-		public event EventHandler<GalleryToolFilterChangeEventArgs> GalleryToolFilterChange;
-		public event EventHandler<QuickAccessToolbarModifiedEventArgs> QuickAccessToolbarModified;
+		public event BeforeToolbarListDropdownEventHandler BeforeToolbarListDropdown;
+		public event GalleryToolFilterChangeEventHandler GalleryToolFilterChange;
+		public event QuickAccessToolbarModifiedEventHandler QuickAccessToolbarModified;
 		public event ToolDropdownEventHandler AfterToolDropdown;
 
 		/// <summary>Raises BeforeRibbonTabSelected; true when a handler cancelled the selection.</summary>
@@ -114,11 +117,55 @@ namespace Infragistics.Win.UltraWinToolbars
 		}
 
 		public int DesignerFlags { get; set; }
+		public bool IsGlassSupported { get; set; }
 		public Control DockWithinContainer { get; set; }
 		public Type DockWithinContainerBaseType { get; set; }
 		public FormDisplayStyle FormDisplayStyle { get; set; }
 		public int ShowFullMenusDelay { get; set; }
 		public ToolbarStyle Style { get; set; }
+		public bool UseAppStyling { get; set; } = true;
+		public bool UseLargeImagesOnToolbar { get; set; }
+		public string StyleLibraryName { get; set; }
+		public MiniToolbar MiniToolbar { get; } = new MiniToolbar();
+		public RuntimeCustomizationOptions RuntimeCustomizationOptions { get; set; }
+
+		/// <summary>Saves the layout (the stand-in's: the style and each tool's caption, visibility and enabled state).</summary>
+		public void SaveAsBinary(System.IO.Stream stream, bool saveUserCustomizations)
+		{
+			System.IO.BinaryWriter writer = new System.IO.BinaryWriter(stream);
+			writer.Write((int)this.Style);
+			System.Collections.Generic.List<ToolBase> tools = new System.Collections.Generic.List<ToolBase>(this.Tools);
+			writer.Write(tools.Count);
+			foreach (ToolBase tool in tools)
+			{
+				writer.Write(tool.Key);
+				writer.Write(tool.SharedProps.Caption ?? string.Empty);
+				writer.Write(tool.SharedProps.Visible);
+				writer.Write(tool.SharedProps.Enabled);
+			}
+			writer.Flush();
+		}
+
+		/// <summary>Loads what SaveAsBinary saved onto the tools that still exist.</summary>
+		public void LoadFromBinary(System.IO.Stream stream)
+		{
+			System.IO.BinaryReader reader = new System.IO.BinaryReader(stream);
+			this.Style = (ToolbarStyle)reader.ReadInt32();
+			int count = reader.ReadInt32();
+			for (int i = 0; i < count; i++)
+			{
+				string key = reader.ReadString();
+				string caption = reader.ReadString();
+				bool visible = reader.ReadBoolean();
+				bool enabled = reader.ReadBoolean();
+				if (!this.Tools.Exists(key))
+					continue;
+				SharedProps props = this.Tools[key].SharedProps;
+				props.Caption = caption.Length == 0 ? null : caption;
+				props.Visible = visible;
+				props.Enabled = enabled;
+			}
+		}
 		public bool Office2007UICompatibility { get; set; } = true;
 		public Infragistics.Win.Notifications.NotificationBadgeSettings NotificationBadgeSettings { get; } = new Infragistics.Win.Notifications.NotificationBadgeSettings();
 		public IUIElementCreationFilter CreationFilter { get; set; }
@@ -202,7 +249,13 @@ namespace Infragistics.Win.UltraWinToolbars
 				return false;
 
 			menu.Items.Clear();
-			foreach (ToolBase instance in popup.Tools)
+			// The tools added to a toolbar's instance of the popup show in the menu too (the instance shares the popup's tools).
+			System.Collections.Generic.List<ToolBase> instances = new System.Collections.Generic.List<ToolBase>(popup.Tools);
+			foreach (UltraToolbar toolbar in this.Toolbars)
+				foreach (ToolBase shown in toolbar.NonInheritedTools)
+					if (shown != popup && shown is PopupMenuTool && shown.Key == popup.Key)
+						instances.AddRange(((PopupMenuTool)shown).Tools);
+			foreach (ToolBase instance in instances)
 			{
 				ToolBase tool = this.tools.Exists(instance.Key) ? this.tools[instance.Key] : instance;
 				if (!tool.SharedProps.Visible)
@@ -224,6 +277,15 @@ namespace Infragistics.Win.UltraWinToolbars
 				Appearance appearance = tool.SharedProps.AppearancesSmall.Appearance;
 				if (appearance != null)
 					item.Image = appearance.Image as Image;
+				if (tool is PopupMenuTool)
+				{
+					// A popup menu tool in a menu opens its own menu of tools.
+					string key = tool.Key;
+					item.DropDownItems.Add(new ToolStripSeparator());
+					item.DropDownOpening += (sender, args) => this.FillMenu((ToolStripDropDownMenu)item.DropDown, key);
+					menu.Items.Add(item);
+					continue;
+				}
 				item.Click += (sender, args) => this.ClickTool(tool);
 				menu.Items.Add(item);
 			}
@@ -357,6 +419,23 @@ namespace Infragistics.Win.UltraWinToolbars
 
 		/// <summary>Switches the manager's events on and off.</summary>
 		public UltraToolbarsEventManager EventManager { get; } = new UltraToolbarsEventManager();
+
+		private NavigationToolbar navigationToolbar;
+
+		/// <summary>The back/forward toolbar with its navigation history.</summary>
+		public NavigationToolbar NavigationToolbar
+		{
+			get { return this.navigationToolbar ?? (this.navigationToolbar = new NavigationToolbar(this)); }
+		}
+
+		public event AfterNavigationEventHandler AfterNavigation;
+
+		/// <summary>Raised after a move back or forward through the navigation toolbar's history.</summary>
+		protected internal virtual void OnAfterNavigation(AfterNavigationEventArgs e)
+		{
+			if (this.AfterNavigation != null && this.EventManager.IsEnabled(ToolbarEventIds.AfterNavigation))
+				this.AfterNavigation(this, e);
+		}
 
 		protected virtual void OnToolClick(ToolClickEventArgs e)
 		{

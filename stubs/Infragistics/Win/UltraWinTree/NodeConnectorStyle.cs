@@ -8,5 +8,6 @@ namespace Infragistics.Win.UltraWinTree
 		Dotted,
 		Solid,
 		RootOnly,
+		Dashed,
 	}
 }

@@ -8,6 +8,8 @@ namespace Infragistics.Win.UltraWinTree
 	public class Override
 	{
 		public UltraTreeColumnSet ColumnSet { get; set; }
+		/// <summary>The index of the column set (in the tree's ColumnSets) the nodes use; kept as set.</summary>
+		public int ColumnSetIndex { get; set; } = -1;
 		private Appearance nodeAppearance;
 
 		public DefaultableBoolean AllowCopy { get; set; }
@@ -20,6 +22,8 @@ namespace Infragistics.Win.UltraWinTree
 		public Size ImageSize { get; set; }
 		public SelectType SelectionType { get; set; }
 		public NodeStyle NodeStyle { get; set; }
+		public int GlyphPadding { get; set; }
+		public int ItemHeight { get; set; }
 		public ShowExpansionIndicator ShowExpansionIndicator { get; set; }
 		public NodeDoubleClickAction NodeDoubleClickAction { get; set; }
 		public TipStyleNode TipStyleNode { get; set; }
@@ -30,6 +34,8 @@ namespace Infragistics.Win.UltraWinTree
 		public int NodeSpacingBefore { get; set; }
 		public int NodeSpacingAfter { get; set; }
 		public SortType Sort { get; set; }
+		/// <summary>Compares two nodes (UltraTreeNode) when the nodes are sorted (null: by their text).</summary>
+		public System.Collections.IComparer SortComparer { get; set; }
 		public UIElementBorderStyle BorderStyleNode { get; set; }
 		/// <summary>Whether nodes show and edit their text through their Editor.</summary>
 		public DefaultableBoolean UseEditor { get; set; }

@@ -76,6 +76,29 @@ namespace Infragistics.Win.UltraWinTree
 				this.Tree.Invalidate();
 		}
 
+		/// <summary>Orders these nodes and their descendants by the Sort and SortComparer resolved for each level (a stable sort; Default and None keep the order).</summary>
+		internal void SortBySettings(UltraTree tree)
+		{
+			if (this.nodes.Count == 0)
+				return;
+			int level = this.nodes[0].Level;
+			Override levelOverride = tree.NodeLevelOverrides.Find(level);
+			SortType sort = levelOverride != null && levelOverride.Sort != SortType.Default ? levelOverride.Sort : tree.Override.Sort;
+			System.Collections.IComparer comparer = (levelOverride != null ? levelOverride.SortComparer : null) ?? tree.Override.SortComparer;
+			if (sort == SortType.Ascending || sort == SortType.Descending)
+			{
+				bool descending = sort == SortType.Descending;
+				System.Comparison<UltraTreeNode> compare = (x, y) => comparer != null ? comparer.Compare(x, y) : string.Compare(x.Text, y.Text, System.StringComparison.CurrentCulture);
+				List<UltraTreeNode> sorted = System.Linq.Enumerable.ToList(System.Linq.Enumerable.OrderBy(this.nodes, n => n, System.Collections.Generic.Comparer<UltraTreeNode>.Create((x, y) => descending ? compare(y, x) : compare(x, y))));
+				this.nodes.Clear();
+				this.nodes.AddRange(sorted);
+			}
+			foreach (UltraTreeNode node in this.nodes)
+				if (node.HasNodes)
+					node.Nodes.SortBySettings(tree);
+			tree.Invalidate();
+		}
+
 		private sealed class CellValueComparer : System.Collections.IComparer
 		{
 			public int Compare(object x, object y)
@@ -108,7 +131,12 @@ namespace Infragistics.Win.UltraWinTree
 			node.ParentCollection = this;
 			this.nodes.Insert(index, node);
 			if (this.Tree != null)
+			{
+				// A tree with nodes has an active node: the first root node added, until another is activated.
+				if (this.ParentNode == null)
+					this.Tree.ActivateFirstNodeIfNone(node);
 				this.Tree.Invalidate();
+			}
 		}
 
 		public int IndexOf(UltraTreeNode node)

@@ -36,6 +36,24 @@ namespace Infragistics.Win.UltraWinTree
 				this.AfterCheck(this, new NodeEventArgs(node));
 		}
 
+		/// <summary>The separator of the texts in a node's FullPath.</summary>
+		public string PathSeparator { get; set; } = "\\";
+
+		/// <summary>Collapses every node of the tree.</summary>
+		public void CollapseAll()
+		{
+			System.Collections.Generic.Stack<UltraTreeNode> nodes = new System.Collections.Generic.Stack<UltraTreeNode>();
+			foreach (UltraTreeNode node in this.Nodes)
+				nodes.Push(node);
+			while (nodes.Count > 0)
+			{
+				UltraTreeNode node = nodes.Pop();
+				node.Expanded = false;
+				foreach (UltraTreeNode child in node.Nodes)
+					nodes.Push(child);
+			}
+		}
+
 		public UltraTree()
 		{
 			this.nodes = new TreeNodesCollection(this, null);
@@ -64,10 +82,23 @@ namespace Infragistics.Win.UltraWinTree
 			}
 		}
 
+		/// <summary>Makes the node active (without the activate event) when the tree has no active node.</summary>
+		internal void ActivateFirstNodeIfNone(UltraTreeNode node)
+		{
+			if (this.activeNode == null)
+				this.activeNode = node;
+		}
+
 		public Override Override
 		{
 			get { return this.treeOverride; }
 			set { this.treeOverride = value ?? new Override(); }
+		}
+
+		/// <summary>Re-orders the nodes of each level by the Sort and SortComparer resolved for it (the level's override, then the tree's).</summary>
+		public void RefreshSort()
+		{
+			this.Nodes.SortBySettings(this);
 		}
 
 		public NodeLevelOverridesCollection NodeLevelOverrides
@@ -106,6 +137,10 @@ namespace Infragistics.Win.UltraWinTree
 		public bool ShowLines { get; set; } = true;
 		public Color ImageTransparentColor { get; set; }
 		public Color NodeConnectorColor { get; set; }
+		public int ImagePadding { get; set; }
+		public bool UseAppStyling { get; set; } = true;
+		/// <summary>Whether the tree draws a focus rectangle around the active node (kept as set).</summary>
+		public DefaultableBoolean DrawsFocusRect { get; set; }
 		public Scrollbar Scrollable { get; set; }
 		public Image ExpansionIndicatorImageCollapsed { get; set; }
 		public Image ExpansionIndicatorImageCollapsedHotTracked { get; set; }
@@ -299,9 +334,141 @@ namespace Infragistics.Win.UltraWinTree
 			return null;
 		}
 
+		/// <summary>The shown nodes, top to bottom (a node's children when it is expanded).</summary>
+		private List<UltraTreeNode> VisibleNodeList()
+		{
+			List<UltraTreeNode> list = new List<UltraTreeNode>();
+			AddVisible(this.nodes, list);
+			return list;
+		}
+
+		private static void AddVisible(TreeNodesCollection nodes, List<UltraTreeNode> list)
+		{
+			foreach (UltraTreeNode node in nodes)
+			{
+				if (!node.Visible)
+					continue;
+				list.Add(node);
+				if (node.Expanded && node.HasNodes)
+					AddVisible(node.Nodes, list);
+			}
+		}
+
+		/// <summary>The state the actions depend on: the active node, its place and expansion, the selection, editing.</summary>
+		public UltraTreeState CurrentState
+		{
+			get
+			{
+				UltraTreeState state = 0;
+				UltraTreeNode active = this.activeNode;
+				if (this.selectedNodes.Count > 0)
+					state |= UltraTreeState.NodesSelected;
+				if (this.EditNode != null)
+					state |= UltraTreeState.InEdit;
+				if (active == null)
+					return state;
+				state |= UltraTreeState.ActiveNode;
+				if (active.HasNodes)
+					state |= UltraTreeState.ActiveNodeExpandable;
+				if (active.Expanded)
+					state |= UltraTreeState.ActiveNodeExpanded;
+				if (active.Selected)
+					state |= UltraTreeState.ActiveNodeSelected;
+				if (active.Parent != null)
+					state |= UltraTreeState.ActiveNodeHasParent;
+				List<UltraTreeNode> shown = this.VisibleNodeList();
+				int index = shown.IndexOf(active);
+				if (index == 0)
+					state |= UltraTreeState.FirstNode;
+				if (index == shown.Count - 1)
+					state |= UltraTreeState.LastNode;
+				return state;
+			}
+		}
+
+		/// <summary>
+		/// Performs the action as the keyboard does; false when the current state doesn't allow it.
+		/// Moving to a node selects it (Shift adds it to the selection, Control moves without selecting).
+		/// </summary>
 		public bool PerformAction(UltraTreeAction action, bool shift, bool control)
 		{
-			return false;
+			UltraTreeNode active = this.activeNode;
+			List<UltraTreeNode> shown = this.VisibleNodeList();
+			int index = active == null ? -1 : shown.IndexOf(active);
+			UltraTreeNode target = null;
+			switch (action)
+			{
+				case UltraTreeAction.NextNode:
+					if (index < 0 || index == shown.Count - 1) return false;
+					target = shown[index + 1];
+					break;
+				case UltraTreeAction.PrevNode:
+					if (index <= 0) return false;
+					target = shown[index - 1];
+					break;
+				case UltraTreeAction.FirstNode:
+					if (shown.Count == 0) return false;
+					target = shown[0];
+					break;
+				case UltraTreeAction.LastNode:
+					if (shown.Count == 0) return false;
+					target = shown[shown.Count - 1];
+					break;
+				case UltraTreeAction.ParentNode:
+					if (active == null || active.Parent == null) return false;
+					target = active.Parent;
+					break;
+				case UltraTreeAction.ExpandNode:
+					if (active == null || !active.HasNodes || active.Expanded) return false;
+					active.Expanded = true;
+					return active.Expanded;
+				case UltraTreeAction.CollapseNode:
+					if (active == null || !active.Expanded) return false;
+					active.Expanded = false;
+					return !active.Expanded;
+				case UltraTreeAction.ToggleExpansion:
+					if (active == null || !active.HasNodes) return false;
+					active.Expanded = !active.Expanded;
+					return true;
+				case UltraTreeAction.SelectActiveNode:
+					if (active == null) return false;
+					if (control && active.Selected)
+						this.selectedNodes.Remove(active);
+					else if (control || shift)
+						this.selectedNodes.Add(active);
+					else
+						active.Selected = true;
+					this.Invalidate();
+					return true;
+				case UltraTreeAction.BeginEdit:
+					if (active == null || this.EditNode != null) return false;
+					active.BeginEdit();
+					return active.IsInEditMode;
+				case UltraTreeAction.EndEdit:
+					if (this.EditNode == null) return false;
+					this.EditNode.EndEdit(false);
+					return true;
+				case UltraTreeAction.DeleteNodes:
+					if (this.selectedNodes.Count == 0 || this.Override.AllowDelete == DefaultableBoolean.False) return false;
+					foreach (UltraTreeNode node in new List<UltraTreeNode>(this.selectedNodes))
+					{
+						this.selectedNodes.Remove(node);
+						if (node == this.activeNode)
+							this.ActiveNode = null;
+						node.Remove();
+					}
+					this.Invalidate();
+					return true;
+				default:
+					return false;
+			}
+
+			this.ActiveNode = target;
+			if (shift)
+				this.selectedNodes.Add(target);
+			else if (!control)
+				target.Selected = true;
+			return true;
 		}
 
 		public void CutSelectedNodes()
@@ -468,11 +635,15 @@ namespace Infragistics.Win.UltraWinTree
 				handler(this, new AfterCheckSynchronizationCompleteEventArgs(affectedNodes));
 		}
 
+		/// <summary>Switches the tree's events off and on.</summary>
+		public TreeEventManager EventManager { get; } = new TreeEventManager();
+		public ScrollBounds ScrollBounds { get; set; }
+
 		/// <summary>Raised when a node's Selected value changes.</summary>
 		protected internal virtual void OnAfterSelect(SelectEventArgs e)
 		{
 			AfterNodeSelectEventHandler handler = this.AfterSelect;
-			if (handler != null)
+			if (handler != null && this.EventManager.IsEnabled(TreeEventIds.AfterSelect))
 				handler(this, e);
 		}
 
@@ -876,7 +1047,20 @@ namespace Infragistics.Win.UltraWinTree
 		}
 
 		/// <summary>Raised before a node expands; a cancel keeps it collapsed.</summary>
-		public event EventHandler<CancelableNodeEventArgs> BeforeExpand;
+		public event BeforeNodeChangedEventHandler BeforeExpand;
+
+		/// <summary>Raised before a node collapses; a cancel keeps it expanded.</summary>
+		public event BeforeNodeChangedEventHandler BeforeCollapse;
+
+		/// <summary>Raises BeforeCollapse; true when a handler cancelled the collapse.</summary>
+		internal bool OnBeforeCollapse(UltraTreeNode node)
+		{
+			if (this.BeforeCollapse == null)
+				return false;
+			CancelableNodeEventArgs e = new CancelableNodeEventArgs(node);
+			this.BeforeCollapse(this, e);
+			return e.Cancel;
+		}
 
 		/// <summary>Raises BeforeExpand; true when a handler cancelled the expansion.</summary>
 		internal bool OnBeforeExpand(UltraTreeNode node)

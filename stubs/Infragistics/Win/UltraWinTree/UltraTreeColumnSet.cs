@@ -3,7 +3,10 @@ namespace Infragistics.Win.UltraWinTree
 {
 	public class UltraTreeColumnSet
 	{
-		public Appearance CellAppearance { get; } = new Appearance();
+		public Appearance CellAppearance { get; set; } = new Appearance();
+		public Appearance ColumnHeaderAppearance { get; set; } = new Appearance();
+		public UIElementBorderStyle BorderStyleCell { get; set; }
+		public HeaderStyle HeaderStyle { get; set; }
 		private readonly ColumnSetSettingsResolved settingsResolved;
 
 		public UltraTreeColumnSet()

@@ -35,6 +35,16 @@ namespace Infragistics.Win.UltraWinTree
 		}
 
 		public string Text { get; set; }
+
+		/// <summary>The texts of the node and its ancestors, joined by the tree's path separator.</summary>
+		public string FullPath
+		{
+			get
+			{
+				string separator = this.Control != null ? this.Control.PathSeparator : "\\";
+				return this.Parent != null ? this.Parent.FullPath + separator + this.Text : this.Text;
+			}
+		}
 		public string ForceApplyResources { get; set; }
 		public object Tag { get; set; }
 
@@ -44,12 +54,20 @@ namespace Infragistics.Win.UltraWinTree
 		private bool expanded;
 
 		/// <summary>Expanding raises the tree's BeforeExpand first; a cancel leaves the node collapsed.</summary>
+		/// <summary>Whether the node shows in the tree's visible area (the stand-in tree shows every node).</summary>
+		public bool IsInView
+		{
+			get { return true; }
+		}
+
 		public bool Expanded
 		{
 			get { return this.expanded; }
 			set
 			{
 				if (value && !this.expanded && this.Control != null && this.Control.OnBeforeExpand(this))
+					return;
+				if (!value && this.expanded && this.Control != null && this.Control.OnBeforeCollapse(this))
 					return;
 				this.expanded = value;
 			}
@@ -113,7 +131,12 @@ namespace Infragistics.Win.UltraWinTree
 			get { return this.nodes ?? (this.nodes = new TreeNodesCollection(null, this)); }
 		}
 
-		internal bool HasNodes
+		/// <summary>Scrolls the tree to show the node (the stand-in tree shows every node: nothing to do).</summary>
+		public void BringIntoView()
+		{
+		}
+
+		public bool HasNodes
 		{
 			get { return this.nodes != null && this.nodes.Count > 0; }
 		}

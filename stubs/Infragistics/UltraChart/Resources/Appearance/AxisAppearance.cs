@@ -7,6 +7,9 @@ namespace Infragistics.UltraChart.Resources.Appearance
 	public class AxisAppearance
 	{
 		private AxisLabelAppearance labels = new AxisLabelAppearance();
+
+		/// <summary>The space left at the axis' ends.</summary>
+		public AxisMarginsAppearance Margin { get; } = new AxisMarginsAppearance();
 		private GridlinesAppearance majorGridLines = new GridlinesAppearance();
 		private GridlinesAppearance minorGridLines = new GridlinesAppearance();
 		private ScrollScaleAppearance scrollScale = new ScrollScaleAppearance();

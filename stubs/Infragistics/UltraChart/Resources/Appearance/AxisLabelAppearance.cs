@@ -23,6 +23,7 @@ namespace Infragistics.UltraChart.Resources.Appearance
 
 		public bool Flip { get; set; }
 		public Font Font { get; set; }
+		public Color FontColor { get; set; }
 		public string ItemFormatString { get; set; }
 		public StringAlignment HorizontalAlign { get; set; }
 		public StringAlignment VerticalAlign { get; set; }

@@ -16,6 +16,7 @@ namespace Infragistics.UltraChart.Resources.Appearance
 
 		public bool Flip { get; set; }
 		public Font Font { get; set; }
+		public Color FontColor { get; set; }
 		public string FormatString { get; set; }
 		public StringAlignment HorizontalAlign { get; set; }
 		public StringAlignment VerticalAlign { get; set; }

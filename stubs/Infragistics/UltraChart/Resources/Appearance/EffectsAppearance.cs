@@ -5,6 +5,8 @@ namespace Infragistics.UltraChart.Resources.Appearance
 	{
 		private EffectsCollection effects = new EffectsCollection();
 
+		public bool Enabled { get; set; } = true;
+
 		public EffectsCollection Effects
 		{
 			get { return this.effects; }

@@ -52,6 +52,7 @@ namespace Infragistics.UltraChart.Shared.Styles
 		SplineChart3D,
 		StackBarChart3D,
 		StackColumnChart3D,
-		StackedCylinderBarChart3D
+		StackedCylinderBarChart3D,
+		TreeMap,
 	}
 }

@@ -4,6 +4,8 @@ namespace Infragistics.UltraChart.Shared.Styles
 	public enum ColorModels
 	{
 		CustomLinear,
-		CustomSkin
+		CustomSkin,
+		PyramidLinear,
+		PaletteLinear3Start,
 	}
 }

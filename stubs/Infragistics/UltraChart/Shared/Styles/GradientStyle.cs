@@ -9,6 +9,7 @@ namespace Infragistics.UltraChart.Shared.Styles
 		BackwardDiagonal,
 		DiagonalRight,
 		Diagonal_Right,
-		Elliptical
+		Elliptical,
+		HorizontalCenter,
 	}
 }

@@ -5,5 +5,7 @@ namespace Infragistics.Win.SupportDialogs.RibbonCustomizationProvider
 	{
 		Ribbon,
 		QuickAccessToolbar,
+		/// <summary>The same as QuickAccessToolbar.</summary>
+		QAT = QuickAccessToolbar,
 	}
 }

@@ -1,14 +1,17 @@
 // Stand-in for the vendor control library (not its code): a number editor with a calculator drop-down (a plain combo box).
 using System.ComponentModel;
 using System.Windows.Forms;
+using System;
+using Infragistics.Win.UltraWinEditors;
 
 namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 {
-	public class UltraCalculatorDropDown : ComboBox, ISupportInitialize
+	public class UltraCalculatorDropDown : ComboBox, ISupportInitialize, Infragistics.Win.UltraWinEditors.EditorButtonControlBase, Infragistics.Win.UltraWinEditors.IEditorButtonOwner
 	{
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
+		public System.Drawing.Color ImageTransparentColor { get; set; }
 
 		/// <summary>The calculator's buttons.</summary>
 		public CalculatorButtonsCollection Buttons { get; } = new CalculatorButtonsCollection();
@@ -19,6 +22,85 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 
 		void ISupportInitialize.EndInit()
 		{
+		}
+
+		// Editor buttons: the buttons of ButtonsLeft and ButtonsRight act on the control's editor and raise the control's button events.
+		public event EventHandler<EditorButtonEventArgs> EditorButtonClick;
+		public event EventHandler<SpinButtonClickEventArgs> EditorSpinButtonClick;
+		public event EventHandler<BeforeEditorButtonDropDownEventArgs> BeforeEditorButtonDropDown;
+		public event EventHandler<EditorButtonEventArgs> AfterEditorButtonCloseUp;
+		public event UIElementEventHandler MouseEnterElement;
+		public event UIElementEventHandler MouseLeaveElement;
+		public DefaultableBoolean UseOsThemes { get; set; }
+
+		EmbeddableEditorBase IEditorButtonOwner.ButtonEditor
+		{
+			get { return this.CalcEditor; }
+		}
+
+		void IEditorButtonOwner.OnEditorButtonClick(EditorButtonEventArgs e)
+		{
+			if (this.EditorButtonClick != null)
+				this.EditorButtonClick(this, e);
+		}
+
+		void IEditorButtonOwner.OnEditorSpinButtonClick(SpinButtonClickEventArgs e)
+		{
+			if (this.EditorSpinButtonClick != null)
+				this.EditorSpinButtonClick(this, e);
+		}
+
+		bool IEditorButtonOwner.OnBeforeEditorButtonDropDown(BeforeEditorButtonDropDownEventArgs e)
+		{
+			if (this.BeforeEditorButtonDropDown != null)
+				this.BeforeEditorButtonDropDown(this, e);
+			return e.Cancel;
+		}
+
+		void IEditorButtonOwner.OnAfterEditorButtonCloseUp(EditorButtonEventArgs e)
+		{
+			if (this.AfterEditorButtonCloseUp != null)
+				this.AfterEditorButtonCloseUp(this, e);
+		}
+
+		/// <summary>Closes the drop-downs of the control's dropped-down buttons.</summary>
+		public void CloseEditorButtonDropDowns()
+		{
+			EditorButtonsCollection.CloseDropDowns(this.ButtonsLeft, this.ButtonsRight);
+		}
+
+		private void OwnButtons()
+		{
+			this.ButtonsLeft.Owner = this;
+			this.ButtonsRight.Owner = this;
+		}
+
+		/// <summary>The number shown (the text; setting it shows the value as text).</summary>
+		public object Value
+		{
+			get { return this.Text; }
+			set { this.Text = value == null ? string.Empty : System.Convert.ToString(value); }
+		}
+
+		private CalcDropDownEditor calcEditor;
+
+		/// <summary>The control's editor: its value is the control's value.</summary>
+		private CalcDropDownEditor CalcEditor
+		{
+			get
+			{
+				if (this.calcEditor == null)
+				{
+					this.calcEditor = new CalcDropDownEditor();
+					this.calcEditor.Host(this, () => this.Value, v => this.Value = v);
+				}
+				return this.calcEditor;
+			}
+		}
+
+		public UltraCalculatorDropDown()
+		{
+			this.OwnButtons();
 		}
 	}
 }

@@ -4,5 +4,9 @@ namespace Infragistics.Win.UltraWinSchedule.CalendarCombo
 	public class DateButton
 	{
 		public string Caption { get; set; }
+		public UltraWinSchedule.DateButtonType Type { get; set; }
+		public System.DateTime Date { get; set; }
+		public string ToolTip { get; set; }
+		public UltraWinSchedule.DateButtonAction Action { get; set; }
 	}
 }

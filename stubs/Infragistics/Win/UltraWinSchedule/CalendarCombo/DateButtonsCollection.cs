@@ -5,5 +5,12 @@ namespace Infragistics.Win.UltraWinSchedule.CalendarCombo
 {
 	public class DateButtonsCollection : Collection<DateButton>
 	{
+		/// <summary>Adds a new button of the type and returns it.</summary>
+		public DateButton Add(UltraWinSchedule.DateButtonType type)
+		{
+			DateButton button = new DateButton { Type = type };
+			this.Add(button);
+			return button;
+		}
 	}
 }

@@ -170,7 +170,7 @@ namespace Infragistics.Win.UltraWinGrid.DocumentExport
 				height = pageSize.Width;
 			}
 
-			Margins pageMargins = helper.Section.PageMargins;
+			Infragistics.Documents.Reports.Report.Margins pageMargins = helper.Section.PageMargins;
 
 			width += pageMargins.Left + pageMargins.Right;
 			height += pageMargins.Top + pageMargins.Bottom;

@@ -1,0 +1,95 @@
+Option Strict On
+Option Explicit On
+
+Namespace My.Resources
+
+    ''' <summary>
+    '''  A strongly-typed resource class, for looking up localized strings, etc.
+    ''' </summary>
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Private resourceCulture As Global.System.Globalization.CultureInfo
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    resourceMan = New Global.System.Resources.ResourceManager("Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set
+                resourceCulture = value
+            End Set
+        End Property
+
+        Friend ReadOnly Property CodeViewerTitle() As String
+            Get
+                Return ResourceManager.GetString("CodeViewerTitle", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DataPoints() As String
+            Get
+                Return ResourceManager.GetString("DataPoints", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property RangeValue() As String
+            Get
+                Return ResourceManager.GetString("RangeValue", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property StartValue() As String
+            Get
+                Return ResourceManager.GetString("StartValue", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property SampleTitle() As String
+            Get
+                Return ResourceManager.GetString("SampleTitle", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property StockPrice() As String
+            Get
+                Return ResourceManager.GetString("StockPrice", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property StockVolume() As String
+            Get
+                Return ResourceManager.GetString("StockVolume", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property CS_CodeViewerFilePath() As String
+            Get
+                Return ResourceManager.GetString("CS_CodeViewerFilePath", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property VB_CodeViewerFilePath() As String
+            Get
+                Return ResourceManager.GetString("VB_CodeViewerFilePath", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property SampleDescription() As String
+            Get
+                Return ResourceManager.GetString("SampleDescription", resourceCulture)
+            End Get
+        End Property
+
+    End Module
+End Namespace

@@ -1,0 +1,61 @@
+namespace StyleLibraryBrowser {
+    
+    
+    /// <summary>
+    ///   A strongly-typed resource class, for looking up localized strings, etc.
+    /// </summary>
+    [global::System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "4.0.0.0")]
+    [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
+    [global::System.Runtime.CompilerServices.CompilerGeneratedAttribute()]
+    internal class Strings {
+        
+        private static global::System.Resources.ResourceManager resourceMan;
+        
+        private static global::System.Globalization.CultureInfo resourceCulture;
+        
+        internal Strings() {
+        }
+        
+        internal static global::System.Resources.ResourceManager ResourceManager {
+            get {
+                if (object.ReferenceEquals(resourceMan, null)) {
+                    resourceMan = new global::System.Resources.ResourceManager("StyleLibraryBrowser.Strings", typeof(Strings).Assembly);
+                }
+                return resourceMan;
+            }
+        }
+        
+        internal static global::System.Globalization.CultureInfo Culture {
+            get {
+                return resourceCulture;
+            }
+            set {
+                resourceCulture = value;
+            }
+        }
+
+        internal static string ClickFolder {
+            get {
+                return ResourceManager.GetString("ClickFolder", resourceCulture);
+            }
+        }
+
+        internal static string AppStylistErrorText {
+            get {
+                return ResourceManager.GetString("AppStylistErrorText", resourceCulture);
+            }
+        }
+
+        internal static string AppStylistErrorTitle {
+            get {
+                return ResourceManager.GetString("AppStylistErrorTitle", resourceCulture);
+            }
+        }
+
+        internal static string None {
+            get {
+                return ResourceManager.GetString("None", resourceCulture);
+            }
+        }
+    }
+}

@@ -1,0 +1,79 @@
+namespace UltraTimeSpanEditor_CS.Properties {
+    
+    
+    /// <summary>
+    ///   A strongly-typed resource class, for looking up localized strings, etc.
+    /// </summary>
+    [global::System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "4.0.0.0")]
+    [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
+    [global::System.Runtime.CompilerServices.CompilerGeneratedAttribute()]
+    internal class Resources {
+        
+        private static global::System.Resources.ResourceManager resourceMan;
+        
+        private static global::System.Globalization.CultureInfo resourceCulture;
+        
+        internal Resources() {
+        }
+        
+        internal static global::System.Resources.ResourceManager ResourceManager {
+            get {
+                if (object.ReferenceEquals(resourceMan, null)) {
+                    resourceMan = new global::System.Resources.ResourceManager("UltraTimeSpanEditor_CS.Properties.Resources", typeof(Resources).Assembly);
+                }
+                return resourceMan;
+            }
+        }
+        
+        internal static global::System.Globalization.CultureInfo Culture {
+            get {
+                return resourceCulture;
+            }
+            set {
+                resourceCulture = value;
+            }
+        }
+
+        internal static string MinutesFormat {
+            get {
+                return ResourceManager.GetString("MinutesFormat", resourceCulture);
+            }
+        }
+
+        internal static string HoursFormat {
+            get {
+                return ResourceManager.GetString("HoursFormat", resourceCulture);
+            }
+        }
+
+        internal static string DaysFormat {
+            get {
+                return ResourceManager.GetString("DaysFormat", resourceCulture);
+            }
+        }
+
+        internal static string WeeksFormat {
+            get {
+                return ResourceManager.GetString("WeeksFormat", resourceCulture);
+            }
+        }
+
+        internal static string MinRangeMsgInfo {
+            get {
+                return ResourceManager.GetString("MinRangeMsgInfo", resourceCulture);
+            }
+        }
+
+        internal static string MaxRangeMsgInfo {
+            get {
+                return ResourceManager.GetString("MaxRangeMsgInfo", resourceCulture);
+            }
+        }
+
+        internal static string MsgBoxCaption {
+            get {
+                return ResourceManager.GetString("MsgBoxCaption", resourceCulture);
+            }
+        }
+    }
+}

@@ -1,0 +1,16 @@
+namespace Validator_CS
+{
+    using System;
+    using System.Windows.Forms;
+
+    static class Program
+    {
+        [STAThread]
+        static void Main()
+        {
+            Application.EnableVisualStyles();
+            Application.SetCompatibleTextRenderingDefault(false);
+            Application.Run(new frmUltraWinValidator());
+        }
+    }
+}

@@ -1,0 +1,80 @@
+// Stand-in for the vendor control library (not its code): an editor button that drops down a control of the form under the editor.
+using System.Collections.Generic;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinEditors
+{
+	public class DropDownEditorButton : EditorButton
+	{
+		private static readonly Dictionary<Control, DropDownEditorButton> buttonsOfControls = new Dictionary<Control, DropDownEditorButton>();
+		private Control control;
+
+		public DropDownEditorButton()
+		{
+		}
+
+		public DropDownEditorButton(string key) : base(key)
+		{
+		}
+
+		/// <summary>The control the button drops down.</summary>
+		public Control Control
+		{
+			get { return this.control; }
+			set
+			{
+				if (this.control != null)
+					buttonsOfControls.Remove(this.control);
+				this.control = value;
+				if (value != null)
+					buttonsOfControls[value] = this;
+			}
+		}
+
+		public bool IsDroppedDown { get; private set; }
+
+		/// <summary>The drop-down button whose Control the control is (null when there is none).</summary>
+		public static DropDownEditorButton FromControl(Control control)
+		{
+			DropDownEditorButton button;
+			return control != null && buttonsOfControls.TryGetValue(control, out button) ? button : null;
+		}
+
+		/// <summary>Drops the control down: the owning control raises BeforeEditorButtonDropDown first (a cancel keeps it closed); the control shows.</summary>
+		public bool DropDown()
+		{
+			if (this.IsDroppedDown)
+				return true;
+			if (this.Owner != null && this.Owner.OnBeforeEditorButtonDropDown(new BeforeEditorButtonDropDownEventArgs { Button = this }))
+				return false;
+			this.IsDroppedDown = true;
+			if (this.control != null)
+			{
+				this.control.Visible = true;
+				this.control.BringToFront();
+			}
+			return true;
+		}
+
+		/// <summary>Closes the drop-down: the control hides and the owning control raises AfterEditorButtonCloseUp.</summary>
+		public void CloseUp()
+		{
+			if (!this.IsDroppedDown)
+				return;
+			this.IsDroppedDown = false;
+			if (this.control != null)
+				this.control.Visible = false;
+			if (this.Owner != null)
+				this.Owner.OnAfterEditorButtonCloseUp(new EditorButtonEventArgs { Button = this });
+		}
+
+		/// <summary>A click drops the control down or closes it.</summary>
+		public override void PerformClick()
+		{
+			if (this.IsDroppedDown)
+				this.CloseUp();
+			else
+				this.DropDown();
+		}
+	}
+}

@@ -1,0 +1,257 @@
+// Stand-in for the vendor control library (not its code): an Office-style navigation bar: its items are drawn one after another along the bar; a click selects an item, hovering one opens its peek (a popup with a caption, the caption buttons and the control the PeekOpening handler hands over).
+using System;
+using System.ComponentModel;
+using System.Drawing;
+using System.Windows.Forms;
+using Infragistics.Win.Peek;
+
+namespace Infragistics.Win.UltraWinOfficeNavBar
+{
+	public class UltraOfficeNavBar : UltraControlBase, ISupportInitialize
+	{
+		private NavBarItem selectedItem;
+		private NavBarItem hoverItem;
+		private Form peekForm;
+		private NavBarItem peekItem;
+		private Control peekContentParent;
+		private readonly Timer showTimer = new Timer();
+
+		public UltraOfficeNavBar()
+		{
+			this.Items = new NavBarItemsCollection(this);
+			this.showTimer.Tick += (sender, e) =>
+			{
+				this.showTimer.Stop();
+				if (this.hoverItem != null)
+					this.OpenPeek(this.hoverItem);
+			};
+		}
+
+		public event EventHandler<SelectedItemChangedEventArgs> SelectedItemChanged;
+		public event EventHandler<PeekOpeningEventArgs> PeekOpening;
+		public event EventHandler<PeekClosedEventArgs> PeekClosed;
+		public event EventHandler<PeekButtonClickedEventArgs> PeekButtonClicked;
+
+		public NavBarItemsCollection Items { get; private set; }
+		public NavBarItemSettings ItemSettings { get; } = new NavBarItemSettings();
+		public NavBarStyle Style { get { return this.style; } set { this.style = value; this.Invalidate(); } }
+		private NavBarStyle style;
+		public NavBarOrientation Orientation { get { return this.orientation; } set { this.orientation = value; this.Invalidate(); } }
+		private NavBarOrientation orientation;
+		public TextPlacement TextPlacement { get; set; }
+		public TextOrientation TextOrientation { get; set; }
+		public Alignment ItemAlignment { get { return this.itemAlignment; } set { this.itemAlignment = value; this.Invalidate(); } }
+		private Alignment itemAlignment;
+		public OverflowVisibility OverflowVisibility { get; set; }
+		public OverflowLocation OverflowLocation { get; set; }
+		/// <summary>Milliseconds the mouse rests on an item before its peek opens.</summary>
+		public int AutoShowDelay { get; set; } = 500;
+		/// <summary>Milliseconds before a peek the mouse left closes (kept; the stand-in's peek closes when it loses focus).</summary>
+		public int AutoHideDelay { get; set; } = 300;
+		/// <summary>How many items are shown (0: all).</summary>
+		public int MaxVisibleItems { get { return this.maxVisibleItems; } set { this.maxVisibleItems = value; this.Invalidate(); } }
+		private int maxVisibleItems;
+		public bool UseAppStyling { get; set; } = true;
+
+		public NavBarStyle StyleResolved
+		{
+			get { return this.Style == NavBarStyle.Default ? NavBarStyle.Office2013 : this.Style; }
+		}
+
+		public NavBarOrientation OrientationResolved
+		{
+			get { return this.Orientation == NavBarOrientation.Default ? NavBarOrientation.Horizontal : this.Orientation; }
+		}
+
+		public TextPlacement TextPlacementResolved
+		{
+			get { return this.TextPlacement == TextPlacement.Default ? TextPlacement.TextOnly : this.TextPlacement; }
+		}
+
+		public NavBarItem SelectedItem
+		{
+			get { return this.selectedItem; }
+			set
+			{
+				if (this.selectedItem == value)
+					return;
+				this.selectedItem = value;
+				this.Invalidate();
+				if (value != null && this.SelectedItemChanged != null)
+					this.SelectedItemChanged(this, new SelectedItemChangedEventArgs(value));
+			}
+		}
+
+		void ISupportInitialize.BeginInit()
+		{
+		}
+
+		void ISupportInitialize.EndInit()
+		{
+		}
+
+		/// <summary>The items shown: the visible ones, at most MaxVisibleItems of them.</summary>
+		private System.Collections.Generic.List<NavBarItem> ShownItems()
+		{
+			System.Collections.Generic.List<NavBarItem> shown = new System.Collections.Generic.List<NavBarItem>();
+			foreach (NavBarItem item in this.Items)
+				if (item.Visible && (this.MaxVisibleItems <= 0 || shown.Count < this.MaxVisibleItems))
+					shown.Add(item);
+			return shown;
+		}
+
+		/// <summary>The rectangle of each shown item: equal parts along the bar, in item order.</summary>
+		private Rectangle ItemRect(int index, int count)
+		{
+			bool horizontal = this.OrientationResolved == NavBarOrientation.Horizontal;
+			Size client = this.ClientSize;
+			int extent = 90;
+			int length = horizontal ? client.Width : client.Height;
+			int start = this.ItemAlignment == Alignment.Center ? (length - extent * count) / 2
+				: this.ItemAlignment == Alignment.Far ? length - extent * count : 0;
+			start = Math.Max(0, start) + index * extent;
+			return horizontal ? new Rectangle(start, 0, extent, client.Height) : new Rectangle(0, start, client.Width, extent);
+		}
+
+		private NavBarItem ItemAt(Point point)
+		{
+			System.Collections.Generic.List<NavBarItem> shown = this.ShownItems();
+			for (int i = 0; i < shown.Count; i++)
+				if (this.ItemRect(i, shown.Count).Contains(point))
+					return shown[i];
+			return null;
+		}
+
+		protected override void OnPaint(PaintEventArgs e)
+		{
+			base.OnPaint(e);
+			System.Collections.Generic.List<NavBarItem> shown = this.ShownItems();
+			for (int i = 0; i < shown.Count; i++)
+			{
+				NavBarItem item = shown[i];
+				Rectangle rect = this.ItemRect(i, shown.Count);
+				if (item == this.selectedItem)
+					e.Graphics.FillRectangle(SystemBrushes.ControlLight, rect);
+				TextRenderer.DrawText(e.Graphics, item.Text ?? item.Key, this.Font, rect, item == this.selectedItem ? SystemColors.HotTrack : this.ForeColor,
+					TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine);
+			}
+		}
+
+		protected override void OnMouseClick(MouseEventArgs e)
+		{
+			base.OnMouseClick(e);
+			NavBarItem item = this.ItemAt(e.Location);
+			if (item != null)
+			{
+				this.ClosePeek();
+				this.SelectedItem = item;
+			}
+		}
+
+		protected override void OnMouseMove(MouseEventArgs e)
+		{
+			base.OnMouseMove(e);
+			NavBarItem item = this.ItemAt(e.Location);
+			if (item == this.hoverItem)
+				return;
+			this.hoverItem = item;
+			this.showTimer.Stop();
+			if (item != null && item != this.peekItem && this.ItemSettings.DisplayPeekOnHover != DefaultableBoolean.False)
+			{
+				this.showTimer.Interval = Math.Max(1, this.AutoShowDelay);
+				this.showTimer.Start();
+			}
+		}
+
+		protected override void OnMouseLeave(EventArgs e)
+		{
+			base.OnMouseLeave(e);
+			this.hoverItem = null;
+			this.showTimer.Stop();
+		}
+
+		/// <summary>Raises PeekOpening and shows the control its handler hands over above the item, with the item's caption and the caption buttons.</summary>
+		internal void OpenPeek(NavBarItem item)
+		{
+			this.ClosePeek();
+			PeekOpeningEventArgs e = new PeekOpeningEventArgs(item);
+			if (this.PeekOpening != null)
+				this.PeekOpening(this, e);
+			if (e.Cancel || e.PeekContent == null)
+				return;
+
+			Form peek = new Form { FormBorderStyle = FormBorderStyle.FixedToolWindow, ShowInTaskbar = false, StartPosition = FormStartPosition.Manual, Text = string.Empty };
+			Panel caption = new Panel { Dock = DockStyle.Top, Height = 28 };
+			Label captionText = new Label { Dock = DockStyle.Fill, TextAlign = ContentAlignment.MiddleCenter, Text = item.PeekCaption };
+			caption.Controls.Add(captionText);
+			foreach (PeekCaptionEditorButton button in this.ItemSettings.PeekCaptionButtonsLeft)
+				caption.Controls.Add(this.CaptionButton(item, button, captionText, DockStyle.Left));
+			foreach (PeekCaptionEditorButton button in this.ItemSettings.PeekCaptionButtonsRight)
+				caption.Controls.Add(this.CaptionButton(item, button, captionText, DockStyle.Right));
+
+			this.peekContentParent = e.PeekContent.Parent;
+			Size size = e.PeekContent.Size;
+			e.PeekContent.Dock = DockStyle.Fill;
+			peek.Controls.Add(e.PeekContent);
+			peek.Controls.Add(caption);
+			peek.ClientSize = new Size(Math.Max(size.Width, 200), Math.Max(size.Height, 100) + caption.Height);
+			Point location = this.PointToScreen(this.ItemRect(this.ShownItems().IndexOf(item), this.ShownItems().Count).Location);
+			peek.Location = new Point(location.X, Math.Max(0, location.Y - peek.Height));
+			peek.Deactivate += (sender, args) => this.ClosePeek();
+
+			this.peekForm = peek;
+			this.peekItem = item;
+			peek.Show(this.FindForm());
+		}
+
+		private Button CaptionButton(NavBarItem item, PeekCaptionEditorButton button, Label captionText, DockStyle dock)
+		{
+			Button control = new Button { Dock = dock, Width = 28, Text = button.Text ?? (dock == DockStyle.Left ? "<" : ">"), Tag = button };
+			control.Click += (sender, e) =>
+			{
+				PeekButtonClickedEventArgs args = new PeekButtonClickedEventArgs(item, button);
+				if (this.PeekButtonClicked != null)
+					this.PeekButtonClicked(this, args);
+				if (args.ClosePeek)
+					this.ClosePeek();
+				else
+					captionText.Text = item.PeekCaption;
+			};
+			return control;
+		}
+
+		/// <summary>Closes the open peek, gives its content back to the control it came from, and raises PeekClosed.</summary>
+		internal void ClosePeek()
+		{
+			Form peek = this.peekForm;
+			NavBarItem item = this.peekItem;
+			if (peek == null)
+				return;
+			this.peekForm = null;
+			this.peekItem = null;
+			foreach (Control control in new System.Collections.ArrayList(peek.Controls))
+			{
+				if (control is Panel)
+					continue;
+				control.Dock = DockStyle.None;
+				peek.Controls.Remove(control);
+				if (this.peekContentParent != null && !this.peekContentParent.IsDisposed)
+					this.peekContentParent.Controls.Add(control);
+			}
+			peek.Close();
+			peek.Dispose();
+			if (this.PeekClosed != null)
+				this.PeekClosed(this, new PeekClosedEventArgs(item));
+		}
+
+		protected override void Dispose(bool disposing)
+		{
+			if (disposing)
+			{
+				this.showTimer.Dispose();
+				this.ClosePeek();
+			}
+			base.Dispose(disposing);
+		}
+	}
+}

@@ -1,0 +1,11 @@
+// Stand-in for the vendor control library (not its code): the element of a tree's vertical scroll bar.
+namespace Infragistics.Win.UltraWinTree
+{
+	public class VerticalScrollbarUIElement : UIElement
+	{
+		public VerticalScrollbarUIElement(UIElement parent)
+			: base(parent)
+		{
+		}
+	}
+}

@@ -1,0 +1,218 @@
+Imports System.Reflection
+Imports EditorButtonsDemo
+Imports Infragistics.Win
+Imports Infragistics.Win.UltraWinEditors
+Imports Infragistics.Win.UltraWinTree
+Imports Xunit
+
+Public Class MainDialogTests
+    Implements IDisposable
+
+    Private ReadOnly dialog As New MainDialog()
+
+    Public Sub New()
+        dialog.Show()
+        Application.DoEvents()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        dialog.Close()
+    End Sub
+
+    Private Shared Sub Raise(control As Control, method As String, e As EventArgs)
+        GetType(Control).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})
+    End Sub
+
+    Private Function Tree() As UltraExplorerTree
+        Return dialog.Controls.OfType(Of UltraExplorerTree)().Single()
+    End Function
+
+    <Fact>
+    Public Sub NumericEditor_PlusAndMinusStepTheValue_NotBelowZero()
+        Dim editor = dialog.ultraNumericEditor1
+        editor.Value = 3
+        DirectCast(editor.ButtonsRight("Plus"), EditorButton).PerformClick()
+        Assert.Equal(4D, Convert.ToDecimal(editor.Value))
+        editor.Value = 0
+        DirectCast(editor.ButtonsRight("Minus"), EditorButton).PerformClick()
+        Assert.Equal(0D, Convert.ToDecimal(editor.Value))
+    End Sub
+
+    <Fact>
+    Public Sub RecordEditor_StepsAndJumps_WithinZeroToFiveHundred()
+        Dim editor = dialog.ultraMaskedEdit2
+        Dim click = Sub(key As String)
+                        Dim button = If(editor.ButtonsLeft(key), editor.ButtonsRight(key))
+                        DirectCast(button, EditorButton).PerformClick()
+                    End Sub
+        click("Last")
+        Assert.Equal(500, editor.Value)
+        click("NextPage")
+        Assert.Equal(500, editor.Value)
+        click("PreviousPage")
+        Assert.Equal(490, editor.Value)
+        click("Previous")
+        Assert.Equal(489, editor.Value)
+        click("First")
+        Assert.Equal(0, editor.Value)
+        click("Previous")
+        Assert.Equal(0, editor.Value)
+        click("Next")
+        Assert.Equal(1, editor.Value)
+    End Sub
+
+    <Fact>
+    Public Sub FontNameEditor_StateButtonDrawsNamesInTheirFonts_AndTheSpinButtonStepsThroughTheList()
+        Dim editor = dialog.ultraFontNameEditor1
+        Dim useFont = DirectCast(editor.ButtonsLeft("UseFont"), StateEditorButton)
+        Dim fontEditor = DirectCast(useFont.Editor, FontNameEditor)
+        Dim before = useFont.Checked
+        useFont.PerformClick()
+        Assert.Equal(Not before, fontEditor.ShowFontNamesInFont)
+        Dim spin = editor.ButtonsRight.OfType(Of SpinEditorButton)().Single()
+        fontEditor.ValueList.SelectedItemIndex = -1
+        spin.PerformClick(SpinButtonItem.Next)
+        Assert.Equal(0, fontEditor.ValueList.SelectedItemIndex)
+        spin.PerformClick(SpinButtonItem.Previous)
+        Assert.Equal(0, fontEditor.ValueList.SelectedItemIndex)
+        If fontEditor.ValueList.ItemCount > 1 Then
+            spin.PerformClick(SpinButtonItem.Next)
+            Assert.Equal(1, fontEditor.ValueList.SelectedItemIndex)
+        End If
+    End Sub
+
+    <Fact>
+    Public Sub DateEditor_NullButtonEmptiesTheDate_AndPutsInToday()
+        Dim editor = dialog.ultraDateTimeEditor1
+        Dim nullValue = DirectCast(editor.ButtonsLeft("NullValue"), StateEditorButton)
+        nullValue.Checked = False
+        nullValue.PerformClick()
+        Assert.Null(editor.Value)
+        Assert.True(nullValue.Checked)
+        nullValue.PerformClick()
+        Assert.Equal(Date.Today, editor.Value)
+        Assert.False(nullValue.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub DateEditor_CalendarDropDown_PutsThePickedDayIntoTheEditor()
+        Dim editor = dialog.ultraDateTimeEditor1
+        editor.Value = New Date(2024, 3, 5)
+        Assert.False(editor.DropDown())
+        Dim calendarButton = DirectCast(editor.ButtonsRight("DropDownCalendar"), DropDownEditorButton)
+        Assert.True(calendarButton.IsDroppedDown)
+        Assert.Equal(New Date(2024, 3, 5), dialog.ultraCalendarInfo1.ActiveDay.Date)
+        dialog.ultraCalendarInfo1.GetDay(New Date(2024, 3, 20), True).Selected = True
+        Raise(dialog.ultraMonthViewMulti1, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Assert.False(calendarButton.IsDroppedDown)
+        Assert.Equal(New Date(2024, 3, 20), editor.Value)
+    End Sub
+
+    <Fact>
+    Public Sub DateEditor_ClosingTheCalendarWithoutAPick_KeepsTheDate()
+        Dim editor = dialog.ultraDateTimeEditor1
+        editor.Value = New Date(2024, 3, 5)
+        Dim calendarButton = DirectCast(editor.ButtonsRight("DropDownCalendar"), DropDownEditorButton)
+        calendarButton.DropDown()
+        Raise(dialog.ultraMonthViewMulti1, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+        Assert.False(calendarButton.IsDroppedDown)
+        Assert.Equal(New Date(2024, 3, 5), editor.Value)
+    End Sub
+
+    <Fact>
+    Public Sub CalculatorEditor_SpinStepsByOne_AndTheLeftButtonClears()
+        Dim editor = dialog.ultraCalculatorDropDown1
+        editor.Value = 7
+        Dim spin = editor.ButtonsRight.OfType(Of SpinEditorButton)().Single()
+        spin.PerformClick(SpinButtonItem.Next)
+        Assert.Equal(8D, Convert.ToDecimal(editor.Value))
+        spin.PerformClick(SpinButtonItem.Previous)
+        spin.PerformClick(SpinButtonItem.Previous)
+        Assert.Equal(6D, Convert.ToDecimal(editor.Value))
+        DirectCast(editor.ButtonsLeft(0), EditorButton).PerformClick()
+        Assert.Equal(0D, Convert.ToDecimal(editor.Value))
+    End Sub
+
+    <Fact>
+    Public Sub CurrencyEditor_CalculatorStartsFromTheAmount_AndEqualsPutsTheResultBack()
+        Dim editor = dialog.ultraCurrencyEditor1
+        editor.Value = 12.5D
+        Dim calculatorButton = editor.ButtonsRight.OfType(Of DropDownEditorButton)().Single()
+        calculatorButton.DropDown()
+        Assert.Equal("12.5", dialog.ultraCalculator1.Text.Replace(",", "."))
+        dialog.ultraCalculator1.Text = "40"
+        Dim raise = GetType(UltraWinCalc.UltraCalculator).GetMethod("OnAfterButtonClicked", BindingFlags.Instance Or BindingFlags.NonPublic)
+        raise.Invoke(dialog.ultraCalculator1, {New UltraWinCalc.CalculatorButtonEventArgs(New UltraWinCalc.CalculatorButton(0) With {.Key = "+"})})
+        Assert.True(calculatorButton.IsDroppedDown)
+        raise.Invoke(dialog.ultraCalculator1, {New UltraWinCalc.CalculatorButtonEventArgs(New UltraWinCalc.CalculatorButton(0) With {.Key = "="})})
+        Assert.False(calculatorButton.IsDroppedDown)
+        Assert.Equal(40D, editor.Value)
+        DirectCast(editor.ButtonsLeft(0), EditorButton).PerformClick()
+        Assert.Equal(0D, editor.Value)
+    End Sub
+
+    <Fact>
+    Public Sub FolderEditor_TreeOpensOnTheTypedFolder_AndEnterTakesTheSelectedOne()
+        Dim editor = dialog.ultraTextEditor3
+        Dim tree = Me.Tree()
+        Assert.False(tree.Visible)
+        Dim folder = tree.Nodes(0).FullPath
+        editor.Text = folder
+        Raise(editor, "OnKeyDown", New KeyEventArgs(Keys.F4))
+        Dim treeButton = DirectCast(editor.ButtonsRight("FolderTree"), DropDownEditorButton)
+        Assert.True(treeButton.IsDroppedDown)
+        Assert.Equal(editor.Width, tree.Width)
+        Assert.True(tree.Nodes(0).Selected)
+        If tree.Nodes.Count > 1 Then
+            tree.Nodes(0).Selected = False
+            tree.Nodes(1).Selected = True
+        End If
+        Raise(tree, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Assert.False(treeButton.IsDroppedDown)
+        Assert.Equal(tree.SelectedNodes(0).FullPath, editor.Text)
+    End Sub
+
+    <Fact>
+    Public Sub TextEditorButtons_CutCopyPasteAndUndoTheText()
+        Dim editor = dialog.ultraTextEditor1
+        Dim click = Sub(key As String)
+                        Dim button = If(editor.ButtonsLeft(key), editor.ButtonsRight(key))
+                        DirectCast(button, EditorButton).PerformClick()
+                    End Sub
+        editor.Text = "alpha beta"
+        editor.Select(0, 6)
+        click("Cut")
+        Assert.Equal("beta", editor.Text)
+        editor.Select(editor.Text.Length, 0)
+        click("Paste")
+        Assert.Equal("betaalpha ", editor.Text)
+        editor.Select(0, 4)
+        click("Copy")
+        editor.Select(0, 0)
+        click("Paste")
+        Assert.Equal("betabetaalpha ", editor.Text)
+    End Sub
+
+    <Fact>
+    Public Sub MaskedEditorButtons_CutAndPasteTheText()
+        Dim editor = dialog.ultraMaskedEdit1
+        editor.Text = "12345"
+        editor.Select(0, 2)
+        DirectCast(editor.ButtonsRight("Cut"), EditorButton).PerformClick()
+        Assert.Equal("345", editor.Text)
+        editor.Select(3, 0)
+        DirectCast(editor.ButtonsRight("Paste"), EditorButton).PerformClick()
+        Assert.Equal("34512", editor.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ThemedEditorsBox_SetsUseOsThemesOnEveryEditor()
+        dialog.chkThemedEditors.Checked = False
+        For Each editor As EditorButtonControlBase In {dialog.ultraTextEditor1, dialog.ultraMaskedEdit2, dialog.ultraNumericEditor1, dialog.ultraDateTimeEditor1, dialog.ultraCurrencyEditor1}
+            Assert.Equal(DefaultableBoolean.False, editor.UseOsThemes)
+        Next
+        dialog.chkThemedEditors.Checked = True
+        Assert.Equal(DefaultableBoolean.True, DirectCast(dialog.ultraCalculatorDropDown1, EditorButtonControlBase).UseOsThemes)
+    End Sub
+
+End Class

@@ -1,0 +1,266 @@
+using System;
+using System.IO;
+using System.Linq;
+using System.Reflection;
+using System.Windows.Forms;
+using Infragistics.Win;
+using Infragistics.Win.IGControls;
+using Infragistics.Win.Misc;
+using Infragistics.Win.UltraWinListView;
+using Infragistics.Win.UltraWinListView.Samples;
+using Infragistics.Win.UltraWinToolbars;
+using Infragistics.Win.UltraWinTree;
+using Xunit;
+
+namespace InfragisticsWinUltraWinListViewS.Tests
+{
+    public class FrmMainTests : IDisposable
+    {
+        private const BindingFlags Instance = BindingFlags.Instance | BindingFlags.NonPublic | BindingFlags.Public;
+        private readonly string folder = Path.Combine(Path.GetTempPath(), "hj294_" + Guid.NewGuid().ToString("N"));
+        private readonly frmMain form = new frmMain();
+
+        public FrmMainTests()
+        {
+            Directory.CreateDirectory(Path.Combine(this.folder, "Sub"));
+            File.WriteAllText(Path.Combine(this.folder, "a.txt"), "hello");
+            File.WriteAllText(Path.Combine(this.folder, "Sub", "b.txt"), "b");
+        }
+
+        public void Dispose()
+        {
+            this.form.Close();
+            Directory.Delete(this.folder, true);
+        }
+
+        /// <summary>Shows the form, answering the warning its Load shows with the given button.</summary>
+        private void Show(DialogResult answer)
+        {
+            Timer timer = new Timer { Interval = 50 };
+            timer.Tick += (s, e) =>
+            {
+                foreach (Form open in Application.OpenForms.Cast<Form>().ToArray())
+                    if (open != this.form && open.Modal)
+                    {
+                        timer.Stop();
+                        open.DialogResult = answer;
+                    }
+            };
+            timer.Start();
+            try
+            {
+                this.form.Show();
+                Application.DoEvents();
+            }
+            finally
+            {
+                timer.Stop();
+            }
+        }
+
+        private T Field<T>(string name)
+        {
+            return (T)typeof(frmMain).GetField(name, Instance).GetValue(this.form);
+        }
+
+        private object Call(string name, params object[] args)
+        {
+            return typeof(frmMain).GetMethods(Instance).Single(m => m.Name == name && m.GetParameters().Length == args.Length && m.GetParameters().Select(p => p.ParameterType).SequenceEqual(args.Select(a => a.GetType()), new AssignableComparer())).Invoke(this.form, args);
+        }
+
+        private class AssignableComparer : System.Collections.Generic.IEqualityComparer<Type>
+        {
+            public bool Equals(Type parameter, Type argument) { return parameter.IsAssignableFrom(argument); }
+            public int GetHashCode(Type type) { return 0; }
+        }
+
+        private static void Raise(object control, string method, EventArgs e)
+        {
+            control.GetType().GetMethod(method, Instance).Invoke(control, new object[] { e });
+        }
+
+        private UltraTree Tree { get { return this.Field<UltraTree>("tvwFolders"); } }
+        private UltraListView List { get { return this.Field<UltraListView>("lvwFiles"); } }
+
+        /// <summary>A node for the test folder under the computer node, selected (as clicking it does).</summary>
+        private UltraTreeNode SelectTestFolder()
+        {
+            UltraTreeNode computer = this.Tree.Nodes["Desktop"].Nodes["MyComputer"];
+            computer.Selected = true;
+            UltraTreeNode node = computer.Nodes.Add(this.folder, Path.GetFileName(this.folder));
+            node.Tag = new DirectoryInfo(this.folder);
+            this.Field<UltraNavigationBar>("unbFolders").FromFullPath(computer.FullPath).Locations.Add(this.folder, Path.GetFileName(this.folder)).Tag = node;
+            node.Selected = true;
+            return node;
+        }
+
+        [Fact]
+        public void Load_AfterTheWarning_ShowsDesktopAndComputer_AndTheColumns()
+        {
+            this.Show(DialogResult.Yes);
+            Assert.True(this.form.Visible);
+            UltraTreeNode desktop = this.Tree.Nodes["Desktop"];
+            Assert.Equal("Computer", desktop.Nodes["MyComputer"].Text);
+            Assert.Equal(new[] { "Size", "Type", "DateModified", "DateCreated", "Attributes" }, this.List.SubItemColumns.Cast<UltraListViewSubItemColumn>().Select(c => c.Key).ToArray());
+            Assert.Equal(UltraListViewStyle.Details, this.List.View);
+            Assert.Equal("Desktop", this.Field<UltraNavigationBar>("unbFolders").RootLocation.Key);
+            Assert.Single(this.Field<UltraNavigationBar>("unbFolders").ActionButtons);
+        }
+
+        [Fact]
+        public void Load_AnsweredNo_ClosesTheForm()
+        {
+            this.Show(DialogResult.No);
+            Assert.True(this.form.IsDisposed || !this.form.Visible);
+        }
+
+        [Fact]
+        public void SelectingComputer_ListsTheDrives_AndAFolder_ListsItsFoldersThenFiles()
+        {
+            this.Show(DialogResult.Yes);
+            UltraTreeNode computer = this.Tree.Nodes["Desktop"].Nodes["MyComputer"];
+            computer.Selected = true;
+            Assert.NotEmpty(computer.Nodes.Cast<UltraTreeNode>());
+            Assert.All(computer.Nodes.Cast<UltraTreeNode>(), n => Assert.IsType<DirectoryInfo>(n.Tag));
+
+            this.SelectTestFolder();
+            Assert.Equal(new[] { "Sub", "a.txt" }, this.List.Items.Cast<UltraListViewItem>().Select(i => i.Text).ToArray());
+            UltraListViewItem file = this.List.Items[1];
+            Assert.Equal(1L, file.SubItems["Size"].Value);
+            Assert.Equal("TXT File", file.SubItems["Type"].Value);
+            Assert.Equal("File Folder", this.List.Items[0].SubItems["Type"].Value);
+            Assert.Same(this.List.Items[0], this.List.ActiveItem);
+        }
+
+        [Fact]
+        public void DoubleClickingAFolder_OpensItsNode()
+        {
+            this.Show(DialogResult.Yes);
+            this.SelectTestFolder();
+            Raise(this.List, "OnItemDoubleClick", new ItemDoubleClickEventArgs(this.List.Items[0]));
+            Assert.Equal(Path.Combine(this.folder, "Sub"), this.Tree.ActiveNode.Key);
+            Assert.Equal(new[] { "b.txt" }, this.List.Items.Cast<UltraListViewItem>().Select(i => i.Text).ToArray());
+        }
+
+        [Fact]
+        public void ViewMenu_ChangesTheView()
+        {
+            this.Show(DialogResult.Yes);
+            this.SelectTestFolder();
+            Raise(this.List, "OnMouseDown", new MouseEventArgs(MouseButtons.Right, 1, 200, 400, 0));
+            IGContextMenu menu = this.Field<IGContextMenu>("contextMenu1");
+            menu.MenuItems.Cast<MenuItem>().Single(m => m.Text == "Tiles").PerformClick();
+            Assert.Equal(UltraListViewStyle.Tiles, this.List.View);
+            Assert.Equal(2, this.List.Items.Count);
+        }
+
+        [Fact]
+        public void ArrangeByMenu_SortsByTheColumn_AndShowGroupsGroupsTheItems()
+        {
+            this.Show(DialogResult.Yes);
+            this.SelectTestFolder();
+            Raise(this.List, "OnMouseDown", new MouseEventArgs(MouseButtons.Right, 1, 200, 400, 0));
+            MenuItem arrange = this.Field<IGContextMenu>("contextMenu1").MenuItems.Cast<MenuItem>().Single(m => m.Text == "Arrange Icons By");
+            arrange.MenuItems.Cast<MenuItem>().Single(m => m.Text == "Show Groups").PerformClick();
+            Assert.True(this.List.ShowGroups);
+            arrange.MenuItems.Cast<MenuItem>().Single(m => m.Text == "Type").PerformClick();
+            Assert.Equal(Sorting.Descending, this.List.SubItemColumns["Type"].Sorting);
+            Assert.Equal("File Folder", this.List.Items[0].Group.Key);
+            Assert.Equal("TXT File", this.List.Items[1].Group.Key);
+        }
+
+        [Fact]
+        public void ColumnMenu_HidesAColumn_AndAutoFitTogglesFitting()
+        {
+            this.Show(DialogResult.Yes);
+            this.Call("PopulateListViewContextMenu", (object)this.List.SubItemColumns["Size"]);
+            IGContextMenu menu = this.Field<IGContextMenu>("contextMenu1");
+            menu.MenuItems.Cast<MenuItem>().Single(m => m.Text == "Size").PerformClick();
+            Assert.Equal(DefaultableBoolean.False, this.List.SubItemColumns["Size"].VisibleInDetailsView);
+            Assert.Equal(DefaultableBoolean.False, this.List.SubItemColumns["Size"].VisibleInToolTip);
+        }
+
+        [Fact]
+        public void RenameMenu_EditsTheItem_AndApplyingRenamesTheFile()
+        {
+            this.Show(DialogResult.Yes);
+            this.SelectTestFolder();
+            UltraListViewItem file = this.List.Items[1];
+            this.Call("PopulateListViewContextMenu", (object)file);
+            this.Field<IGContextMenu>("contextMenu1").MenuItems.Cast<MenuItem>().Single(m => m.Text == "Rename").PerformClick();
+            Assert.True(file.IsInEditMode);
+
+            EditorWithText editor = new EditorWithText();
+            editor.Value = "c.txt";
+            ItemExitingEditModeEventArgs e = new ItemExitingEditModeEventArgs(file, editor, true);
+            Raise(this.List, "OnItemExitingEditMode", e);
+            Assert.True(e.ApplyChanges);
+            Assert.True(File.Exists(Path.Combine(this.folder, "c.txt")));
+            Assert.False(File.Exists(Path.Combine(this.folder, "a.txt")));
+        }
+
+        [Fact]
+        public void DeleteMenu_IsOff_AndTheDeleteKeyDeletesNothing()
+        {
+            this.Show(DialogResult.Yes);
+            this.SelectTestFolder();
+            UltraListViewItem file = this.List.Items[1];
+            this.Call("PopulateListViewContextMenu", (object)file);
+            Assert.False(this.Field<IGContextMenu>("contextMenu1").MenuItems.Cast<MenuItem>().Single(m => m.Text == "Delete").Enabled);
+            this.List.ActiveItem = file;
+            Raise(this.List, "OnKeyDown", new KeyEventArgs(Keys.Delete));
+            Assert.True(File.Exists(Path.Combine(this.folder, "a.txt")));
+        }
+
+        [Fact]
+        public void EnterKey_OpensTheActiveFolder()
+        {
+            this.Show(DialogResult.Yes);
+            this.SelectTestFolder();
+            this.List.ActiveItem = this.List.Items[0];
+            Raise(this.List, "OnKeyDown", new KeyEventArgs(Keys.Enter));
+            Assert.Equal(Path.Combine(this.folder, "Sub"), this.Tree.ActiveNode.Key);
+        }
+
+        [Fact]
+        public void FolderToolTip_ListsTheFolderContents()
+        {
+            this.Show(DialogResult.Yes);
+            this.SelectTestFolder();
+            ToolTipDisplayingEventArgs e = new ToolTipDisplayingEventArgs(this.List.Items[0], null, "Sub");
+            Raise(this.List, "OnToolTipDisplaying", e);
+            Assert.Equal("Sub" + Environment.NewLine + "Files" + Environment.NewLine + "b.txt", e.ToolTipText);
+        }
+
+        [Fact]
+        public void BackButtonAndNavigationBar_NavigateToTheirFolders()
+        {
+            this.Show(DialogResult.Yes);
+            UltraTreeNode testFolder = this.SelectTestFolder();
+            Raise(this.List, "OnItemDoubleClick", new ItemDoubleClickEventArgs(this.List.Items[0]));
+            UltraToolbarsManager toolbars = this.Field<UltraToolbarsManager>("ultraToolbarsManager1");
+            Assert.Equal("Sub", toolbars.NavigationToolbar.CurrentItem.Text);
+
+            typeof(NavigationToolbar).GetMethod("NavigateBy", Instance).Invoke(toolbars.NavigationToolbar, new object[] { -1 });
+            Assert.Same(testFolder, this.Tree.SelectedNodes.Cast<UltraTreeNode>().Single());
+            Assert.Equal(2, this.List.Items.Count);
+
+            UltraNavigationBar bar = this.Field<UltraNavigationBar>("unbFolders");
+            bar.SelectedLocation = bar.FromFullPath(this.Tree.Nodes["Desktop"].Nodes["MyComputer"].FullPath);
+            Assert.Equal("MyComputer", this.Tree.SelectedNodes.Cast<UltraTreeNode>().Single().Key);
+        }
+            [Fact]
+        public void FileSystemSupport_NamesAttributesAndTypes_AndRefusesABadName()
+        {
+            Assert.Equal("RHA", FileSystemSupport.GetDisplayString(FileAttributes.ReadOnly | FileAttributes.Hidden | FileAttributes.Archive));
+            Assert.Equal("Local Disc ", FileSystemSupport.GetDisplayString(Infragistics.Win.UltraWinListView.Samples.DriveType.Fixed));
+            FileSystemSupport support = new FileSystemSupport();
+            Assert.Equal("File", support.GetFileType(Path.Combine(this.folder, "noextension")));
+            UltraListViewItem item = new UltraListViewItem("a.txt", null) { Tag = new FileInfo(Path.Combine(this.folder, "a.txt")) };
+            Assert.False(support.RenameFileSystemObject(item, "bad/name"));
+            Assert.False(support.RenameFileSystemObject(item, ""));
+            Assert.True(support.DeleteFileSystemObject(item));
+            Assert.False(File.Exists(Path.Combine(this.folder, "a.txt")));
+        }
+    }
+}

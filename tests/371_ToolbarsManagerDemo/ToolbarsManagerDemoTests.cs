@@ -1,0 +1,109 @@
+using System;
+using System.Linq;
+using System.Reflection;
+using System.Windows.Forms;
+using Infragistics.Extension.Models;
+using Infragistics.Win;
+using Infragistics.Win.UltraWinEditors;
+using Infragistics.Win.UltraWinGrid;
+using Infragistics.Win.UltraWinToolbars;
+using Infragistics.Win.UltraWinTree;
+using Xunit;
+
+namespace ToolbarsManagerDemo.Tests
+{
+    public class ToolbarsManagerDemoTests
+    {
+        private const BindingFlags Instance = BindingFlags.Instance | BindingFlags.NonPublic | BindingFlags.Public;
+
+        private static T Field<T>(object target, string name)
+        {
+            return (T)target.GetType().GetField(name, Instance).GetValue(target);
+        }
+
+        private static void Run(Action<global::ToolbarsManagerDemo.ToolbarsManagerDemo, MenuControl, UltraToolbarsManager> test)
+        {
+            // The explorer bar reads ..\Images\IG_Icon.ico from the working folder: the sample's exe folder, as
+            // when the browser starts it.
+            string previous = Environment.CurrentDirectory;
+            Environment.CurrentDirectory = System.IO.Path.GetFullPath(System.IO.Path.Combine(System.IO.Path.GetDirectoryName(typeof(MenuControl).Assembly.Location), "..", "..", "..", "Samples", "bin", "371_ToolbarsManagerDemo"));
+            global::ToolbarsManagerDemo.ToolbarsManagerDemo form = new global::ToolbarsManagerDemo.ToolbarsManagerDemo();
+            try
+            {
+                form.Show();
+                Application.DoEvents();
+                MenuControl menu = Field<MenuControl>(form, "_menuControl");
+                test(form, menu, Field<UltraToolbarsManager>(menu, "ultraToolbarsManager1"));
+            }
+            finally
+            {
+                form.Close();
+                Environment.CurrentDirectory = previous;
+            }
+        }
+
+        [Fact]
+        public void Load_BuildsTheMenusTaskPaneTreeAndStyles()
+        {
+            Run((form, menu, manager) =>
+            {
+                Assert.Equal(new[] { Properties.Resources.Menu_Tool_File, Properties.Resources.Menu_Tool_Edit, Properties.Resources.Menu_Tool_Format, Properties.Resources.Menu_Tool_Library },
+                    new[] { "file_menu", "edit_menu", "format_menu", "LibraryMenu" }.Select(k => manager.Tools[k].SharedProps.Caption).ToArray());
+                Assert.Equal(Properties.Resources.New, manager.Tools["New"].SharedProps.Caption);
+
+                UltraTaskPaneToolbar taskPane = (UltraTaskPaneToolbar)manager.Toolbars["TaskPane"];
+                Assert.Equal(300, taskPane.DockedContentExtent);
+                Assert.Equal("Tool2", taskPane.SelectedTaskPaneTool.Key);
+                Assert.IsType<TestData>(Field<UltraGrid>(menu, "ultraGrid1").DataSource);
+
+                UltraTree tree = Field<UltraTree>(menu, "ultraTree1");
+                Assert.Equal(Properties.Resources.WorldFlags, tree.Nodes[0].Text);
+                Assert.Equal(5, tree.Nodes[0].Nodes.Count);
+
+                ComboBoxTool styles = (ComboBoxTool)manager.Tools["cmbOfficeStyle"];
+                Assert.Equal(9, styles.ValueList.ValueListItems.Count);
+                Assert.Equal(ToolbarStyle.Office2013, manager.Style);
+                Assert.Equal(Office2013ColorScheme.DarkGray, Office2013ColorTable.ColorScheme);
+            });
+        }
+
+        [Fact]
+        public void ToolbarImagesOption_SwitchesToLargeImages_AndBack()
+        {
+            Run((form, menu, manager) =>
+            {
+                UltraOptionSet images = Field<UltraOptionSet>(form, "optToolbarImages");
+                images.CheckedIndex = 1;
+                Assert.True(manager.UseLargeImagesOnToolbar);
+                Assert.True(menu.UseLargeImagesForToolbar);
+                images.CheckedIndex = 0;
+                Assert.False(manager.UseLargeImagesOnToolbar);
+            });
+        }
+
+        [Theory]
+        [InlineData(ToolbarStyle.OfficeXP)]
+        [InlineData(ToolbarStyle.VisualStudio2005)]
+        [InlineData(ToolbarStyle.Office2007)]
+        public void StyleCombo_SetsTheToolbarsStyle(ToolbarStyle style)
+        {
+            Run((form, menu, manager) =>
+            {
+                ComboBoxTool styles = (ComboBoxTool)manager.Tools["cmbOfficeStyle"];
+                styles.SelectedIndex = styles.ValueList.ValueListItems.Cast<ValueListItem>().ToList().FindIndex(i => Equals(i.DataValue, style));
+                Assert.Equal(style, manager.Style);
+            });
+        }
+
+        [Fact]
+        public void ClickingAToolThatIsNoListItem_OpensNothing()
+        {
+            Run((form, menu, manager) =>
+            {
+                ToolBase bold = manager.Tools["Bold"];
+                typeof(UltraToolbarsManager).GetMethod("ClickTool", Instance).Invoke(manager, new object[] { bold });
+                Assert.Equal(ToolbarStyle.Office2013, manager.Style);
+            });
+        }
+    }
+}

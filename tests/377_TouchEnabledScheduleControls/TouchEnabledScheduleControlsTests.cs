@@ -1,0 +1,147 @@
+using System;
+using System.Collections.Generic;
+using System.Linq;
+using System.Reflection;
+using System.Windows.Forms;
+using Infragistics.Win;
+using Infragistics.Win.Misc;
+using Infragistics.Win.Touch;
+using Infragistics.Win.UltraMessageBox;
+using Infragistics.Win.UltraWinSchedule;
+using Xunit;
+
+// The forms of the tests share WinForms state: the tests run one at a time.
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
+
+namespace TouchEnabledScheduleControls.Tests
+{
+    public class TouchEnabledScheduleControlsTests : IDisposable
+    {
+        private const BindingFlags Instance = BindingFlags.Instance | BindingFlags.NonPublic | BindingFlags.Public;
+        private readonly TouchEnabledScheduleControls form = new TouchEnabledScheduleControls();
+
+        public TouchEnabledScheduleControlsTests()
+        {
+            this.form.Show();
+            Application.DoEvents();
+        }
+
+        public void Dispose()
+        {
+            this.form.Close();
+        }
+
+        private T Member<T>(string name)
+        {
+            return (T)typeof(TouchEnabledScheduleControls).GetField(name, Instance).GetValue(this.form);
+        }
+
+        /// <summary>Clicks the button on its tab (a button on a hidden tab page takes no click).</summary>
+        private void Click(int tab, string button)
+        {
+            Infragistics.Win.UltraWinTabControl.UltraTabControl tabs = this.Member<Infragistics.Win.UltraWinTabControl.UltraTabControl>("ultraTabControl1");
+            tabs.SelectedTab = tabs.Tabs[tab];
+            Application.DoEvents();
+            this.Member<UltraButton>(button).PerformClick();
+        }
+
+        private void Call(string method, params object[] args)
+        {
+            typeof(TouchEnabledScheduleControls).GetMethod(method, Instance).Invoke(this.form, args);
+        }
+
+        /// <summary>Runs the action while a timer closes every other window the form's code opens (modal boxes); returns their titles.</summary>
+        private List<string> ClosingWindows(Action action)
+        {
+            List<string> titles = new List<string>();
+            Timer closer = new Timer { Interval = 200 };
+            closer.Tick += (s, e) =>
+            {
+                foreach (Form open in Application.OpenForms.Cast<Form>().Where(f => f != this.form).ToList())
+                {
+                    titles.Add(open.Text);
+                    open.Close();
+                }
+            };
+            try
+            {
+                closer.Start();
+                action();
+            }
+            finally
+            {
+                closer.Stop();
+            }
+            return titles;
+        }
+
+        [Fact]
+        public void Load_AddsTheOwnersAndTheAlertButtons()
+        {
+            UltraCalendarInfo calendar = this.Member<UltraCalendarInfo>("ultraCalendarInfo1");
+            Assert.Equal("Owner 2", calendar.Owners["OwnerKey2"].Name);
+            DesktopAlertButtonsCollection buttons = this.Member<UltraDesktopAlert>("ultraDesktopAlert1").AlertButtons;
+            Assert.Equal(new[] { "OpenButton", "SnoozeButton", "DismissButton" }, buttons.Select(b => b.Key).ToArray());
+            Assert.Equal("Snooze", buttons["SnoozeButton"].ToolTipText);
+        }
+
+        [Fact]
+        public void EnableTouchButton_TogglesTheProviderAndNamesTheNextAction()
+        {
+            UltraButton button = this.Member<UltraButton>("btnEnableTouch");
+            bool enabled = this.Member<UltraTouchProvider>("ultraTouchProvider1").Enabled;
+            button.PerformClick();
+            Assert.Equal(!enabled, this.Member<UltraTouchProvider>("ultraTouchProvider1").Enabled);
+            Assert.Equal(enabled ? "Enable Touch" : "Disable Touch", button.Text);
+        }
+
+        [Fact]
+        public void DesktopAlertButton_PreparesTheAlertOfAnAppointmentWithAReminder()
+        {
+            this.Click(5, "btnShowDesktopAlert");
+            Appointment appointment = this.Member<Appointment>("appointment");
+            UltraDesktopAlertShowWindowInfo info = this.Member<UltraDesktopAlertShowWindowInfo>("windowInfo");
+            Assert.True(appointment.Reminder.Enabled);
+            Assert.Equal("Team meeting", info.Caption);
+            Assert.Same(appointment, info.Data);
+            Assert.Contains("Meeting room 1", info.Text);
+        }
+
+        [Fact]
+        public void ReminderOfTheAppointment_ShowsTheDesktopAlertInsteadOfTheDialog()
+        {
+            this.Click(5, "btnShowDesktopAlert");
+            CancelableAppointmentEventArgs e = new CancelableAppointmentEventArgs(this.Member<Appointment>("appointment"));
+            this.Call("UltraCalendarInfo1BeforeDisplayReminderDialog", this.Member<UltraCalendarInfo>("ultraCalendarInfo1"), e);
+            Assert.True(e.Cancel);
+            UltraDesktopAlert alert = this.Member<UltraDesktopAlert>("ultraDesktopAlert1");
+            IEnumerable<UltraDesktopAlertWindowInfo> open = (IEnumerable<UltraDesktopAlertWindowInfo>)typeof(UltraDesktopAlert).GetField("openWindows", Instance).GetValue(alert);
+            Assert.Same(this.Member<Appointment>("appointment"), open.Single().Data);
+            Assert.Equal("Team meeting", open.Single().Caption);
+        }
+
+        [Fact]
+        public void AlertDismissButton_SwitchesTheReminderOffAndSaysSo()
+        {
+            this.Click(5, "btnShowDesktopAlert");
+            Appointment appointment = this.Member<Appointment>("appointment");
+            UltraDesktopAlert alert = this.Member<UltraDesktopAlert>("ultraDesktopAlert1");
+            UltraDesktopAlertWindowInfo window = alert.Show(this.Member<UltraDesktopAlertShowWindowInfo>("windowInfo"));
+            List<string> boxes = this.ClosingWindows(() =>
+                this.Call("UltraDesktopAlertButtonClicked", alert, new AlertButtonClickedEventArgs(window, alert.AlertButtons["DismissButton"])));
+            Assert.False(appointment.Reminder.Enabled);
+            Assert.NotEmpty(boxes);
+        }
+
+        [Fact]
+        public void MessageBoxButton_ShowsTheStyledMessageBox()
+        {
+            List<string> boxes = this.ClosingWindows(() => this.Click(6, "btnShowMessageBox"));
+            UltraMessageBoxInfo info = this.Member<UltraMessageBoxInfo>("messageinfo");
+            Assert.Equal("Touch Enabled Message Box", info.Caption);
+            Assert.Equal(MessageBoxButtons.OKCancel, info.Buttons);
+            Assert.Equal(DefaultableBoolean.True, info.ShowHelpButton);
+            Assert.Contains("Touch Enabled Message Box", boxes);
+        }
+    }
+}
