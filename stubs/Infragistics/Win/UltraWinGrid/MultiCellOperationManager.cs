@@ -51,6 +51,10 @@ namespace Infragistics.Win.UltraWinGrid
 			return false;
 		}
 
+		/// <summary>The cells last copied or cut by a grid of this process: pasting and the grid's clipboard state read it
+		/// rather than asking the X clipboard, whose query can block under Mono.</summary>
+		internal static string CopiedText;
+
 		private bool Copy(List<UltraGridCell> cells)
 		{
 			if (cells.Count == 0)
@@ -59,6 +63,7 @@ namespace Infragistics.Win.UltraWinGrid
 			foreach (IGrouping<UltraGridRow, UltraGridCell> row in cells.GroupBy(c => c.Row))
 				text.Append(string.Join("\t", row.Select(c => c.Text).ToArray())).Append("\r\n");
 			Clipboard.SetText(text.ToString());
+			CopiedText = text.ToString();
 			return true;
 		}
 
@@ -72,7 +77,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private bool Paste()
 		{
 			List<UltraGridCell> cells = this.GetCells();
-			string text = Clipboard.ContainsText() ? Clipboard.GetText() : null;
+			string text = CopiedText;
 			if (cells.Count == 0 || string.IsNullOrEmpty(text))
 				return false;
 			UltraGridCell start = cells[0];

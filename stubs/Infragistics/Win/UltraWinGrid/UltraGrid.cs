@@ -531,7 +531,7 @@ namespace Infragistics.Win.UltraWinGrid
 					state |= UltraGridState.CanUndo;
 				if (this.multiCellOperations != null && this.multiCellOperations.CanRedo)
 					state |= UltraGridState.CanRedo;
-				if (Clipboard.ContainsText())
+				if (!string.IsNullOrEmpty(MultiCellOperationManager.CopiedText))
 					state |= UltraGridState.ClipboardHasText;
 				return (long)state;
 			}
