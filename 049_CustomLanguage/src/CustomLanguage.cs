@@ -49,7 +49,7 @@ namespace CustomLanguage
 				return;
 			}
 
-			CreateTextDocument( Languages.XMLLanguage.Instance );
+			CreateTextDocument( XMLLanguage.Instance );
 
 			txtCode.Text = GetXml( );
 
@@ -257,7 +257,7 @@ namespace CustomLanguage
 				// count "\r\n" as two. Subtracting one per "\r\n" token seen so far realigns them:
 				// a token at offset 10 after two line breaks is selected at 8.
 				rtb.Select(token.OverallOffset - newline, text.Length);
-				Color color = Languages.XMLLanguage.GetColor(token.TerminalSymbol);                 
+				Color color = XMLLanguage.GetColor(token.TerminalSymbol);                 
 				rtb.SelectionColor = color;
 			}
 		}

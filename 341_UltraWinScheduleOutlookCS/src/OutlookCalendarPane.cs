@@ -7,6 +7,7 @@ using Infragistics.Win;
 using Infragistics.Win.Misc;
 using Appearance = Infragistics.Win.Appearance;
 using Owner = Infragistics.Win.UltraWinSchedule.Owner;
+using Day = Infragistics.Win.UltraWinSchedule.Day;
 using Infragistics.Win.UltraWinEditors;
 
 namespace UltraWinSchedule_Outlook_CS

@@ -7,6 +7,7 @@ namespace UltraWinSchedule_Outlook_CS
 	using Infragistics.Win;
 	using Infragistics.Win.UltraWinSchedule;
 	using Infragistics.Shared;
+	using Day = Infragistics.Win.UltraWinSchedule.Day;
 
 	/// <summary>
 	/// A pre-configured UltraMonthViewMulti control used in multi-month

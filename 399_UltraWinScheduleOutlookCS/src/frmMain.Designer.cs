@@ -538,6 +538,8 @@ namespace UltraWinSchedule_Outlook_CS
             this.ultraWeekView1.MaximumOwnersInView = 2;
             this.ultraWeekView1.Name = "ultraWeekView1";
             this.ultraWeekView1.ShowOwnerHeader = Infragistics.Win.DefaultableBoolean.True;
+            this.ultraWeekView1.BeforeScroll += new Infragistics.Win.UltraWinSchedule.BeforeScrollEventHandler(this.ultraWeekView1_BeforeScroll);
+            this.ultraWeekView1.AfterScroll += new Infragistics.Win.UltraWinSchedule.AfterScrollEventHandler(this.ultraWeekView1_AfterScroll);
             // 
             // ultraMonthViewSingle1
             // 
@@ -548,6 +550,8 @@ namespace UltraWinSchedule_Outlook_CS
             this.ultraMonthViewSingle1.MaximumOwnersInView = 2;
             this.ultraMonthViewSingle1.Name = "ultraMonthViewSingle1";
             this.ultraMonthViewSingle1.ShowOwnerHeader = Infragistics.Win.DefaultableBoolean.True;
+            this.ultraMonthViewSingle1.BeforeScroll += new Infragistics.Win.UltraWinSchedule.BeforeScrollEventHandler(this.ultraMonthViewSingle1_BeforeScroll);
+            this.ultraMonthViewSingle1.AfterScroll += new Infragistics.Win.UltraWinSchedule.AfterScrollEventHandler(this.ultraMonthViewSingle1_AfterScroll);
             // 
             // ultraDayView1
             // 

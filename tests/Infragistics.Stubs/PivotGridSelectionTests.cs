@@ -312,7 +312,7 @@ namespace Infragistics.Stubs.Tests
 			Assert.Equal(4, grid.Selection.Cells.Count);
 			Assert.Equal(0, grid.Selection.Rows.Count);
 
-			ISelectableItem item = corner;
+			Infragistics.Shared.ISelectableItem item = corner;
 			Assert.True(item.IsSelected && item.IsSelectable && item.IsDraggable);
 			corner.SelectRange(new Selection.RowSelectableItem(0, grid), true, UIAction.None);
 			Assert.Equal(4, grid.Selection.Cells.Count);

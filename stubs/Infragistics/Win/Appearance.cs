@@ -44,6 +44,7 @@ namespace Infragistics.Win
         public override ImageBackgroundOrigin ImageBackgroundOrigin { get; set; }
         public Color BorderColor3DBase { get; set; }
         public Color BackColorDisabled { get; set; }
+        public Color BackColorDisabled2 { get; set; }
         public Color BorderColor2 { get; set; }
         public Color ForeColorDisabled { get; set; }
         public Alpha BorderAlpha { get; set; }

@@ -16,6 +16,7 @@ namespace Infragistics.Win
 		FontUnderline = 1L << 8,
 		FontData = FontBold | FontItalic | FontUnderline,
 		BorderColor = 1L << 9,
+		Image = 1L << 10,
 		ForceColumnHeaderAppearance = 1L << 40,
 	}
 }

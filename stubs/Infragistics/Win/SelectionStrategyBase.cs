@@ -1,7 +1,7 @@
 // Stand-in for the vendor control library (not its code): the base of the selection strategies.
 namespace Infragistics.Win
 {
-	public abstract class SelectionStrategyBase
+	public abstract class SelectionStrategyBase : Infragistics.Shared.ISelectionStrategy
 	{
 	}
 }

@@ -3,11 +3,11 @@ namespace Infragistics.Win
 {
 	public class SelectionStrategyExtended : SelectionStrategyBase
 	{
-		public SelectionStrategyExtended(ISelectionManager manager)
+		public SelectionStrategyExtended(Infragistics.Shared.ISelectionManager manager)
 		{
 			this.Manager = manager;
 		}
 
-		public ISelectionManager Manager { get; private set; }
+		public Infragistics.Shared.ISelectionManager Manager { get; private set; }
 	}
 }

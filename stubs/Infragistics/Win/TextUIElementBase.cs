@@ -9,7 +9,7 @@ namespace Infragistics.Win
 		}
 
 		/// <summary>The item of the element the text is in (a cell's text gives the cell).</summary>
-		public override ISelectableItem SelectableItem
+		public override Infragistics.Shared.ISelectableItem SelectableItem
 		{
 			get { return this.Parent == null ? null : this.Parent.SelectableItem; }
 		}

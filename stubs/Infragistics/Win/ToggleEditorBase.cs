@@ -6,6 +6,9 @@ namespace Infragistics.Win
 {
 	public abstract class ToggleEditorBase : EmbeddableEditorBase
 	{
+		/// <summary>Handler of a check editor's cancelable BeforeCheckStateChanged event.</summary>
+		public delegate void BeforeCheckStateChangedHandler(object sender, System.ComponentModel.CancelEventArgs e);
+
 		public GlyphType GlyphType { get; set; }
 		public ContentAlignment CheckAlign { get; set; } = ContentAlignment.MiddleLeft;
 

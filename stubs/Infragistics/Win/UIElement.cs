@@ -323,7 +323,7 @@ namespace Infragistics.Win
 			get { return null; }
 		}
 
-		public virtual ISelectableItem SelectableItem
+		public virtual Infragistics.Shared.ISelectableItem SelectableItem
 		{
 			get { return null; }
 		}

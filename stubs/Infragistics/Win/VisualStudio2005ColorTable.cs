@@ -22,5 +22,25 @@ namespace Infragistics.Win
 		{
 			get { return Color.FromArgb(192, 192, 168); }
 		}
+
+		public Color ToolboxGroupHeaderBackColor
+		{
+			get { return Color.FromArgb(221, 218, 203); }
+		}
+
+		public Color ToolboxItemAreaGradientLight
+		{
+			get { return Color.FromArgb(247, 246, 239); }
+		}
+
+		public Color ToolboxItemAreaGradientDark
+		{
+			get { return Color.FromArgb(226, 224, 210); }
+		}
+
+		public Color ToolBorder
+		{
+			get { return Color.FromArgb(127, 157, 185); }
+		}
 	}
 }

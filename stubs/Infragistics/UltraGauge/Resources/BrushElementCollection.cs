@@ -5,5 +5,10 @@ namespace Infragistics.UltraGauge.Resources
 {
 	public class BrushElementCollection : Collection<BrushElement>
 	{
+		public void AddRange(BrushElement[] elements)
+		{
+			foreach (BrushElement element in elements)
+				this.Add(element);
+		}
 	}
 }

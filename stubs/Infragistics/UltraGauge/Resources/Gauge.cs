@@ -7,5 +7,7 @@ namespace Infragistics.UltraGauge.Resources
 		public StrokeElement StrokeElement { get; set; } = new StrokeElement();
 		public double CornerExtent { get; set; }
 		public Margin Margin { get; set; }
+		/// <summary>Where the gauge is drawn in the control; an empty rectangle fills the control.</summary>
+		public System.Drawing.Rectangle Bounds { get; set; }
 	}
 }

@@ -5,6 +5,12 @@ namespace Infragistics.UltraGauge.Resources
 {
 	public class GaugeCollection : Collection<Gauge>
 	{
+		public void AddRange(Gauge[] gauges)
+		{
+			foreach (Gauge gauge in gauges)
+				this.Add(gauge);
+		}
+
 		/// <summary>Adds a new linear gauge and returns it.</summary>
 		public LinearGauge AddLinearGauge()
 		{

@@ -1,11 +1,11 @@
 // Stand-in for the vendor control library (not its code): the base of the markers that show a value on a linear scale.
 namespace Infragistics.UltraGauge.Resources
 {
-	public abstract class LinearGaugeMarker : GaugeComponent
+	public abstract class LinearGaugeMarker : GaugeMarker
 	{
-		public BrushElementCollection BrushElements { get; } = new BrushElementCollection();
-
-		/// <summary>The value the marker shows.</summary>
-		public object Value { get; set; }
+		/// <summary>Where the marker starts across the scale, in percent of the gauge.</summary>
+		public double InnerExtent { get; set; }
+		/// <summary>Where the marker ends across the scale, in percent of the gauge.</summary>
+		public double OuterExtent { get; set; }
 	}
 }

@@ -5,5 +5,8 @@ namespace Infragistics.Win.Misc
 	{
 		public TileHeaderPosition HeaderPosition { get; set; }
 		public DefaultableBoolean ShowCloseButton { get; set; }
+		public DefaultableBoolean ShowStateChangeButton { get; set; }
+		public DefaultableBoolean ShowTileShadow { get; set; }
+		public System.Drawing.Size MaximumSize { get; set; }
 	}
 }

@@ -7,11 +7,15 @@ namespace Infragistics.Win.Misc
     {
         public UltraPanel()
         {
-            ClientArea = new Panel { Dock = DockStyle.Fill };
+            ClientArea = new UltraPanelClientArea { Dock = DockStyle.Fill };
             Controls.Add(ClientArea);
         }
 
-        public Panel ClientArea { get; private set; }
+        public UltraPanelClientArea ClientArea { get; private set; }
+        /// <summary>The name of the style set of the loaded style library the panel takes its look from.</summary>
+        public string StyleSetName { get; set; }
+        public Appearance ClientAreaAppearance { get; set; } = new Appearance();
+        public Appearance DefaultClientAreaAppearance { get; set; } = new Appearance();
         public Appearance Appearance { get; set; } = new Appearance();
         public new UIElementBorderStyle BorderStyle { get; set; }
         public bool UseAppStyling { get; set; } = true;

@@ -28,6 +28,9 @@ namespace Infragistics.Win.Misc
 
 		public TileState State { get; set; }
 
+		/// <summary>The tile's own settings; keeps what is set.</summary>
+		public TileSettings Settings { get; } = new TileSettings();
+
 		/// <summary>Sets the tile's state (the stand-in does not animate).</summary>
 		public void SetState(TileState state, bool animate)
 		{

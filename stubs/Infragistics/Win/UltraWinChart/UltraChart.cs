@@ -66,6 +66,36 @@ namespace Infragistics.Win.UltraWinChart
 			get { return this.data; }
 		}
 
+		/// <summary>The chart's data source (the one of Data).</summary>
+		public object DataSource
+		{
+			get { return this.data.DataSource; }
+			set { this.data.DataSource = value; }
+		}
+
+		/// <summary>Redraws the chart with the current data source.</summary>
+		public void DataBind()
+		{
+			this.data.DataBind();
+		}
+
+		public ColumnChartAppearance ColumnChart { get; set; } = new ColumnChartAppearance();
+
+		/// <summary>The preset file last loaded.</summary>
+		public string LoadedPreset { get; private set; }
+
+		/// <summary>
+		/// Loads a preset file (an XML document; a missing or malformed file throws). The stand-in applies none of
+		/// its settings.
+		/// </summary>
+		public void LoadPreset(string fileName, bool clearChart)
+		{
+			System.Xml.XmlDocument preset = new System.Xml.XmlDocument();
+			preset.Load(fileName);
+			this.LoadedPreset = fileName;
+			this.Invalidate();
+		}
+
 		public CompositeChartAppearance CompositeChart
 		{
 			get { return this.compositeChart; }

@@ -253,7 +253,17 @@ namespace Infragistics.Win.UltraWinDock
 			{
 				WindowDockingArea control = area.ControlPanes.Select(p => p.DockableWindow).Where(w => w != null).Select(w => w.Parent as WindowDockingArea).FirstOrDefault(a => a != null);
 				if (control != null && !this.areaControls.ContainsValue(control))
+				{
 					this.areaControls[area] = control;
+					// A docking area control holding the area's windows but not on the host (the designer left it out) is put there: the manager hosts its areas.
+					if (control.Parent == null && this.HostControl != null)
+					{
+						this.HostControl.Controls.Add(control);
+						MdiClient client = this.HostControl.Controls.OfType<MdiClient>().FirstOrDefault();
+						if (client != null)
+							this.HostControl.Controls.SetChildIndex(control, this.HostControl.Controls.IndexOf(client));
+					}
+				}
 			}
 			foreach (DockAreaPane area in this.dockAreas)
 			{

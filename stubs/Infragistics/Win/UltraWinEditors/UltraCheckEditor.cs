@@ -9,7 +9,18 @@ namespace Infragistics.Win.UltraWinEditors
         public Infragistics.Win.Appearance CheckedAppearance { get; set; } = new Infragistics.Win.Appearance();
         public Infragistics.Win.IUIElementDrawFilter DrawFilter { get; set; }
         public UIElementBorderStyle BorderStyle { get; set; }
-        public event CancelEventHandler BeforeCheckStateChanged;
+        public event Infragistics.Win.ToggleEditorBase.BeforeCheckStateChangedHandler BeforeCheckStateChanged;
+
+        /// <summary>A click changes the check state unless a BeforeCheckStateChanged handler cancels it.</summary>
+        protected override void OnClick(System.EventArgs e)
+        {
+            CancelEventArgs before = new CancelEventArgs();
+            if (this.BeforeCheckStateChanged != null)
+                this.BeforeCheckStateChanged(this, before);
+            if (before.Cancel)
+                return;
+            base.OnClick(e);
+        }
 
         public new Infragistics.Win.Appearance Appearance { get; set; } = new Infragistics.Win.Appearance();
 

@@ -22,6 +22,8 @@ namespace Infragistics.Win.UltraWinEditors
 		}
 
 		public Color BorderShadowColor { get; set; }
+		/// <summary>The name of the style set of the loaded style library the picture box takes its look from.</summary>
+		public string StyleSetName { get; set; }
 		public bool UseAppStyling { get; set; } = true;
 
 		private Appearance appearance;

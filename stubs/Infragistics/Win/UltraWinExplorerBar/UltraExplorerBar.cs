@@ -60,7 +60,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public event ItemEventHandler ItemRemoved;
 		public event CancelableItemEventHandler ItemRemoving;
 		public event SelectedGroupChangedEventHandler SelectedGroupChanged;
-		public event CancelableGroupEventHandler SelectedGroupChanging;
+		public event SelectedGroupChangingEventHandler SelectedGroupChanging;
 
 		/// <summary>The user's clicks, drags and caption edits raise the other events; the stand-in raises these for groups and items
 		/// added and removed through the collections (Add(), RemoveAt) and for a change of the selected group.</summary>
@@ -141,8 +141,50 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public int ColumnSpacing { get; set; }
 		public int ColumnCount { get; set; } = 1;
 		public bool NavigationOverflowButtonAreaVisible { get; set; } = true;
+		/// <summary>How many group headers the navigation pane shows at most (kept; the stand-in shows all).</summary>
+		public int NavigationMaxGroupHeaders { get; set; } = -1;
 		/// <summary>When the navigation pane expands or collapses; the stand-in only keeps it.</summary>
 		public NavigationPaneExpansionMode NavigationPaneExpansionMode { get; set; }
+
+		public event NavigationPaneExpandingEventHandler NavigationPaneExpanding;
+		public event NavigationPaneCollapsingEventHandler NavigationPaneCollapsing;
+
+		private NavigationPaneExpandedState navigationPaneExpandedState;
+		private int expandedWidth;
+
+		/// <summary>Collapsing asks for a narrow width, expanding for the width before the collapse; each raises its
+		/// cancelable event first (the handlers may change the width asked for). The stand-in sizes nothing itself.</summary>
+		public NavigationPaneExpandedState NavigationPaneExpandedState
+		{
+			get { return this.navigationPaneExpandedState; }
+			set
+			{
+				if (value == this.navigationPaneExpandedState)
+					return;
+				if (value == NavigationPaneExpandedState.Collapsed)
+				{
+					int width = this.Width;
+					NavigationPaneCollapsingEventArgs e = new NavigationPaneCollapsingEventArgs(CollapsedWidth);
+					if (this.NavigationPaneCollapsing != null)
+						this.NavigationPaneCollapsing(this, e);
+					if (e.Cancel)
+						return;
+					this.expandedWidth = width;
+				}
+				else
+				{
+					NavigationPaneExpandingEventArgs e = new NavigationPaneExpandingEventArgs(this.expandedWidth > 0 ? this.expandedWidth : this.Width);
+					if (this.NavigationPaneExpanding != null)
+						this.NavigationPaneExpanding(this, e);
+					if (e.Cancel)
+						return;
+				}
+				this.navigationPaneExpandedState = value;
+				this.Invalidate();
+			}
+		}
+
+		private const int CollapsedWidth = 32;
 
 		public ImageList ImageListLarge { get; set; }
 		public Size ImageSizeLarge { get; set; }

@@ -19,6 +19,13 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public object Tag { get; set; }
 		public bool Enabled { get; set; } = true;
 
+		/// <summary>Resolves the group's header appearance as shown now: its small header appearance, then as below.</summary>
+		public void ResolveHeaderAppearance(ref AppearanceData appData, ref AppearancePropFlags requestedProps)
+		{
+			this.Settings.AppearancesSmall.HeaderAppearance.MergeData(ref appData, ref requestedProps);
+			this.ResolveHeaderAppearance(ref appData, ref requestedProps, false, false, this.Selected, false, false, this.Enabled);
+		}
+
 		/// <summary>Resolves the group's header appearance into the appearance data: what its large header appearance sets, then a font (the data's font data is never left null).</summary>
 		public void ResolveHeaderAppearance(ref AppearanceData appData, ref AppearancePropFlags requestedProps, bool isHotTracking, bool isActive, bool isSelected, bool isExpanded, bool isPressed, bool isEnabled)
 		{

@@ -11,6 +11,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		Office2007,
 		OutlookExpress,
 		Vista,
-		Outlook
+		Outlook,
+		VisualStudio2005
 	}
 }

@@ -12,7 +12,7 @@ namespace Infragistics.Win.UltraWinGrid
 
 		public UltraGridCell Cell { get; private set; }
 
-		public override ISelectableItem SelectableItem
+		public override Infragistics.Shared.ISelectableItem SelectableItem
 		{
 			get { return this.Cell; }
 		}

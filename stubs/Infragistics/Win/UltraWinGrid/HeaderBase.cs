@@ -1,7 +1,7 @@
 // Stand-in for the vendor control library (not its code): the base of the grid's column, group and band headers.
 namespace Infragistics.Win.UltraWinGrid
 {
-	public abstract class HeaderBase : ISelectableItem
+	public abstract class HeaderBase : Infragistics.Shared.ISelectableItem
 	{
 		/// <summary>The header's element in the grid's element tree (null while the header is not shown).</summary>
 		public UIElement GetUIElement()
@@ -12,10 +12,10 @@ namespace Infragistics.Win.UltraWinGrid
 			return band.Layout.UIElement.GetDescendant(typeof(HeaderUIElement), this);
 		}
 
-		bool ISelectableItem.IsDraggable { get { return false; } }
-		bool ISelectableItem.IsSelectable { get { return false; } }
-		bool ISelectableItem.IsSelected { get { return false; } }
-		bool ISelectableItem.IsTabStop { get { return false; } }
+		bool Infragistics.Shared.ISelectableItem.IsDraggable { get { return false; } }
+		bool Infragistics.Shared.ISelectableItem.IsSelectable { get { return false; } }
+		bool Infragistics.Shared.ISelectableItem.IsSelected { get { return false; } }
+		bool Infragistics.Shared.ISelectableItem.IsTabStop { get { return false; } }
 
 		/// <summary>Nothing is kept per header about editing in the stand-in.</summary>
 		internal void OnAfterHeaderExitEditMode()

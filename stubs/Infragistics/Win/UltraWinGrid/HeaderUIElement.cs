@@ -35,7 +35,7 @@ namespace Infragistics.Win.UltraWinGrid
 			set { this.text = value; }
 		}
 
-		public override ISelectableItem SelectableItem
+		public override Infragistics.Shared.ISelectableItem SelectableItem
 		{
 			get { return this.header; }
 		}

@@ -3,7 +3,7 @@ using System;
 
 namespace Infragistics.Win.UltraWinGrid
 {
-	public class UltraGridCell : ISelectableItem
+	public class UltraGridCell : Infragistics.Shared.ISelectableItem
 	{
 		private object unboundValue;
 
@@ -128,10 +128,10 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.appearance != null; }
 		}
 
-		bool ISelectableItem.IsDraggable { get { return false; } }
-		bool ISelectableItem.IsSelectable { get { return true; } }
-		bool ISelectableItem.IsSelected { get { return this.Selected; } }
-		bool ISelectableItem.IsTabStop { get { return true; } }
+		bool Infragistics.Shared.ISelectableItem.IsDraggable { get { return false; } }
+		bool Infragistics.Shared.ISelectableItem.IsSelectable { get { return true; } }
+		bool Infragistics.Shared.ISelectableItem.IsSelected { get { return this.Selected; } }
+		bool Infragistics.Shared.ISelectableItem.IsTabStop { get { return true; } }
 
 		public Appearance Appearance { get { return this.appearance ?? (this.appearance = new Appearance()); } set { this.appearance = value; } }
 		private Appearance appearance;

@@ -1,24 +1,24 @@
 // Stand-in for the vendor control library (not its code): selects items with a lasso (plain: no lasso is drawn).
 namespace Infragistics.Win.UltraWinListView
 {
-	internal class LassoSelectionManager : ISelectableItem
+	internal class LassoSelectionManager : Infragistics.Shared.ISelectableItem
 	{
-		bool ISelectableItem.IsDraggable
+		bool Infragistics.Shared.ISelectableItem.IsDraggable
 		{
 			get { return false; }
 		}
 
-		bool ISelectableItem.IsSelectable
+		bool Infragistics.Shared.ISelectableItem.IsSelectable
 		{
 			get { return false; }
 		}
 
-		bool ISelectableItem.IsSelected
+		bool Infragistics.Shared.ISelectableItem.IsSelected
 		{
 			get { return false; }
 		}
 
-		bool ISelectableItem.IsTabStop
+		bool Infragistics.Shared.ISelectableItem.IsTabStop
 		{
 			get { return false; }
 		}

@@ -21,6 +21,13 @@ namespace Infragistics.Win.UltraWinListView
 			this.subItems = new UltraListViewSubItemsCollection(this);
 		}
 
+		/// <summary>An item with its own appearance (none given: a new one).</summary>
+		public UltraListViewItem(object value, object[] subItemValues, Appearance appearance) : this(value, subItemValues)
+		{
+			if (appearance != null)
+				this.Appearance = appearance;
+		}
+
 		public string Key { get; set; }
 
 		/// <summary>Whether the item is among the list view's selected items.</summary>

@@ -6,13 +6,38 @@ using Infragistics.Win.UltraWinPivotGrid.Internal;
 
 namespace Infragistics.Win.UltraWinPivotGrid
 {
-	public class UltraPivotGrid : UltraControlBase, ISelectionManager
+	public class UltraPivotGrid : UltraControlBase, Infragistics.Shared.ISelectionManager
 	{
 		/// <summary>The stand-in pivot grid selects through its own strategies, not through this call.</summary>
-		bool ISelectionManager.SelectItem(ISelectableItem item, bool clearExistingSelection)
+		bool Infragistics.Shared.ISelectionManager.SelectItem(Infragistics.Shared.ISelectableItem item, bool clearExistingSelection)
 		{
 			return false;
 		}
+		// The rest of the selection manager: the stand-in's own selection does not go through these.
+		bool Infragistics.Shared.ISelectionManager.ActivateItem(Infragistics.Shared.ISelectableItem item) { return true; }
+		bool Infragistics.Shared.ISelectionManager.UnselectItem(Infragistics.Shared.ISelectableItem item, bool clearExistingSelection) { return false; }
+		bool Infragistics.Shared.ISelectionManager.SelectRange(Infragistics.Shared.ISelectableItem item, bool clearExistingSelection) { return false; }
+		bool Infragistics.Shared.ISelectionManager.UnselectRange(Infragistics.Shared.ISelectableItem item, bool clearExistingSelection) { return false; }
+		void Infragistics.Shared.ISelectionManager.SetPivotItem(Infragistics.Shared.ISelectableItem item, bool isRangeSelect) { }
+		Infragistics.Shared.ISelectableItem Infragistics.Shared.ISelectionManager.GetPivotItem(Infragistics.Shared.ISelectableItem item) { return null; }
+		void Infragistics.Shared.ISelectionManager.OnMouseUp(ref Infragistics.Win.MouseMessageInfo msginfo) { }
+		bool Infragistics.Shared.ISelectionManager.IsMaxSelectedItemsExceeded(Infragistics.Shared.ISelectableItem item) { return false; }
+		void Infragistics.Shared.ISelectionManager.ClearInitialSelection() { }
+		void Infragistics.Shared.ISelectionManager.SetInitialSelection(Infragistics.Shared.ISelectableItem item) { }
+		Infragistics.Shared.ISelectionStrategy Infragistics.Shared.ISelectionManager.GetSelectionStrategy(Infragistics.Shared.ISelectableItem item) { return null; }
+		bool Infragistics.Shared.ISelectionManager.IsItemSelectableWithCurrentSelection(Infragistics.Shared.ISelectableItem item) { return true; }
+		System.Windows.Forms.Control Infragistics.Shared.ISelectionManager.GetControl() { return this; }
+		Infragistics.Shared.ISelectableItem Infragistics.Shared.ISelectionManager.ItemNearestPoint(System.Drawing.Point point, Infragistics.Shared.ISelectableItem item) { return null; }
+		void Infragistics.Shared.ISelectionManager.DoDragScrollVertical(int timerInterval) { }
+		void Infragistics.Shared.ISelectionManager.DoDragScrollHorizontal(int timerInterval) { }
+		bool Infragistics.Shared.ISelectionManager.DoesDragNeedScrollVertical(System.Drawing.Point mouseLoc, ref int timerInterval) { return false; }
+		bool Infragistics.Shared.ISelectionManager.DoesDragNeedScrollHorizontal(System.Drawing.Point mouseLoc, ref int timerInterval) { return false; }
+		void Infragistics.Shared.ISelectionManager.EnterSnakingMode(Infragistics.Shared.ISelectableItem item) { }
+		void Infragistics.Shared.ISelectionManager.TranslateItem(ref Infragistics.Shared.ISelectableItem item) { }
+		bool Infragistics.Shared.ISelectionManager.OnDragStart(Infragistics.Shared.ISelectableItem item, System.Drawing.Point mousePosition) { return false; }
+		void Infragistics.Shared.ISelectionManager.OnDragMove(ref Infragistics.Win.MouseMessageInfo msginfo) { }
+		void Infragistics.Shared.ISelectionManager.OnDragEnd(bool cancelled) { }
+
 
 		private PivotGridData data;
 		private Selection selection;

@@ -3,7 +3,7 @@ using System;
 
 namespace Infragistics.Win.UltraWinSchedule
 {
-	public class Day
+	public class Day : Infragistics.Shared.ISelectableItem
 	{
 		internal Day(DateTime date)
 		{
@@ -45,6 +45,34 @@ namespace Infragistics.Win.UltraWinSchedule
 				}
 			}
 		}
+
+		/// <summary>Whether the calendar's AlternateSelectedDateRanges hold the day: setting it adds or takes out the day.</summary>
+		public bool SelectedInAlternateDateRanges
+		{
+			get
+			{
+				if (this.CalendarInfo == null)
+					return false;
+				foreach (DateRange range in this.CalendarInfo.AlternateSelectedDateRanges)
+					if (range.StartDate <= this.Date && this.Date <= range.EndDate)
+						return true;
+				return false;
+			}
+			set
+			{
+				if (this.CalendarInfo == null || value == this.SelectedInAlternateDateRanges)
+					return;
+				if (value)
+					this.CalendarInfo.AlternateSelectedDateRanges.Add(this.Date, this.Date);
+				else
+					this.CalendarInfo.AlternateSelectedDateRanges.Remove(this.Date);
+			}
+		}
+
+		bool Infragistics.Shared.ISelectableItem.IsDraggable { get { return false; } }
+		bool Infragistics.Shared.ISelectableItem.IsSelectable { get { return this.Enabled; } }
+		bool Infragistics.Shared.ISelectableItem.IsSelected { get { return this.Selected; } }
+		bool Infragistics.Shared.ISelectableItem.IsTabStop { get { return false; } }
 
 		/// <summary>The day's number in its month.</summary>
 		public int DayNumber

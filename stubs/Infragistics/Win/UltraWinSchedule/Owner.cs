@@ -11,7 +11,22 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		public string Key { get; private set; }
 		public string Name { get; set; }
-		public bool Visible { get; set; } = true;
+		private bool visible = true;
+
+		/// <summary>Whether the views show the owner; a change raises the calendar's CalendarInfoChanged (the owners
+		/// collection, triggered by the owner's Visible).</summary>
+		public bool Visible
+		{
+			get { return this.visible; }
+			set
+			{
+				if (value == this.visible)
+					return;
+				this.visible = value;
+				if (this.CalendarInfo != null)
+					this.CalendarInfo.OnCalendarInfoChanged(new Infragistics.Shared.PropChangeInfo(this.CalendarInfo.Owners, PropertyIds.Owners, new Infragistics.Shared.PropChangeInfo(this, PropertyIds.Visible)));
+			}
+		}
 		/// <summary>Whether this is the calendar's unassigned owner (key "").</summary>
 		public bool IsUnassigned
 		{

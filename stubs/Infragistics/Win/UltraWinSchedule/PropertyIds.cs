@@ -20,6 +20,9 @@ namespace Infragistics.Win.UltraWinSchedule
 		WeekHeaderAppearance,
 		RecurringDateSettings,
 		Recurrence,
-		Owners
+		Owners,
+		AlternateSelectedDateRanges,
+		Index,
+		Visible
 	}
 }

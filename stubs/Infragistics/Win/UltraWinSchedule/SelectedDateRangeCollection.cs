@@ -13,6 +13,46 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 		}
 
+		/// <summary>Called after each change (Add, Remove, Clear) when set (the calendar's alternate ranges tell the calendar).</summary>
+		internal Action Changed;
+
+		private void OnChanged()
+		{
+			if (this.Changed != null)
+				this.Changed();
+		}
+
+		/// <summary>How many different days the ranges hold.</summary>
+		public int SelectedDaysCount
+		{
+			get
+			{
+				HashSet<DateTime> days = new HashSet<DateTime>();
+				foreach (DateRange range in this.ranges)
+					for (DateTime day = range.StartDate; day <= range.EndDate; day = day.AddDays(1))
+						days.Add(day);
+				return days.Count;
+			}
+		}
+
+		/// <summary>Selects the start's day and the given number of days after it.</summary>
+		public DateRange Add(DateTime startDate, int additionalDays)
+		{
+			return this.Add(startDate, startDate.AddDays(additionalDays));
+		}
+
+		/// <summary>Takes the days from the start's day to the end's day out of the ranges.</summary>
+		public void Remove(DateTime startDate, DateTime endDate)
+		{
+			for (DateTime day = startDate.Date; day <= endDate.Date; day = day.AddDays(1))
+				this.RemoveDate(day);
+		}
+
+		public void CopyTo(DateRange[] array, int index)
+		{
+			this.ranges.CopyTo(array, index);
+		}
+
 		public int Count
 		{
 			get { return this.ranges.Count; }
@@ -26,8 +66,10 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>Selects the days from the start's day to the end's day.</summary>
 		public DateRange Add(DateTime startDate, DateTime endDate)
 		{
-			DateRange range = new DateRange(startDate.Date, endDate.Date);
+			// A range given end first is kept start first.
+			DateRange range = startDate.Date <= endDate.Date ? new DateRange(startDate.Date, endDate.Date) : new DateRange(endDate.Date, startDate.Date);
 			this.ranges.Add(range);
+			this.OnChanged();
 			return range;
 		}
 
@@ -40,6 +82,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		public void Clear()
 		{
 			this.ranges.Clear();
+			this.OnChanged();
 		}
 
 		/// <summary>Takes the day out of the ranges, splitting a range that holds it.</summary>
@@ -56,6 +99,7 @@ namespace Infragistics.Win.UltraWinSchedule
 				if (date > range.StartDate)
 					this.ranges.Insert(i, new DateRange(range.StartDate, date.AddDays(-1)));
 			}
+			this.OnChanged();
 		}
 
 		public IEnumerator<DateRange> GetEnumerator()

@@ -33,6 +33,35 @@ namespace Infragistics.Win.UltraWinSchedule
 		public CalendarInfoEventManager EventManager { get; } = new CalendarInfoEventManager();
 		public SelectedDateRanges SelectedDateRanges { get; } = new SelectedDateRanges();
 
+		private SelectedDateRanges alternateSelectedDateRanges;
+
+		/// <summary>A second selection of days the views may show instead of SelectedDateRanges; each change raises
+		/// CalendarInfoChanged (PropertyIds.AlternateSelectedDateRanges).</summary>
+		public SelectedDateRanges AlternateSelectedDateRanges
+		{
+			get
+			{
+				if (this.alternateSelectedDateRanges == null)
+				{
+					SelectedDateRanges ranges = new SelectedDateRanges();
+					ranges.Changed = () => this.OnCalendarInfoChanged(new Infragistics.Shared.PropChangeInfo(ranges, PropertyIds.AlternateSelectedDateRanges));
+					this.alternateSelectedDateRanges = ranges;
+				}
+				return this.alternateSelectedDateRanges;
+			}
+		}
+
+		/// <summary>The first day of the week: FirstDayOfWeek, else the culture's.</summary>
+		public System.DayOfWeek FirstDayOfWeekResolved
+		{
+			get
+			{
+				return this.FirstDayOfWeek == FirstDayOfWeek.Default
+					? System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek
+					: (System.DayOfWeek)(int)this.FirstDayOfWeek;
+			}
+		}
+
 		/// <summary>Raised after days were selected (by a day's Selected).</summary>
 		public event System.EventHandler AfterSelectedDateRangeChange;
 

@@ -5,9 +5,26 @@ namespace Infragistics.Win.UltraWinSchedule
 	/// The stand-in draws no columns, so the counts of the columns in view are 0; a "Resolved" setting is the one set,
 	/// with Default counting as True.
 	/// </summary>
-	public class UltraDayView : ControlWithActivityBase, Infragistics.Win.ISelectionManager
+	public class UltraDayView : ControlWithActivityBase, Infragistics.Shared.ISelectionManager
 	{
 		public Infragistics.Win.Appearance TimeSlotDescriptorAppearance { get; } = new Infragistics.Win.Appearance();
+		public UIElementBorderStyle BorderStyle { get; set; }
+		/// <summary>Whether the view shows the calendar's AlternateSelectedDateRanges as its days (kept).</summary>
+		public bool UseAlternateSelectedDateRanges { get; set; }
+
+		private Infragistics.Win.Appearance appearance;
+
+		public Infragistics.Win.Appearance Appearance
+		{
+			get { return this.appearance ?? (this.appearance = new Infragistics.Win.Appearance()); }
+			set { this.appearance = value; }
+		}
+
+		public void ResetAppearance()
+		{
+			this.appearance = null;
+			this.Invalidate();
+		}
 		public Infragistics.Win.Appearance WorkingHourTimeSlotAppearance { get; } = new Infragistics.Win.Appearance();
 		public Infragistics.Win.Appearance NonWorkingHourTimeSlotAppearance { get; } = new Infragistics.Win.Appearance();
 		public Infragistics.Win.Appearance SelectedTimeSlotAppearance { get; } = new Infragistics.Win.Appearance();
@@ -201,7 +218,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		/// <summary>Selecting a visible day selects the whole day and drops the time slot selection; other items are not selected.</summary>
-		bool Infragistics.Win.ISelectionManager.SelectItem(Infragistics.Win.ISelectableItem item, bool clearExistingSelection)
+		bool Infragistics.Shared.ISelectionManager.SelectItem(Infragistics.Shared.ISelectableItem item, bool clearExistingSelection)
 		{
 			VisibleDay day = item as VisibleDay;
 			if (day == null)
@@ -214,6 +231,31 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.Invalidate();
 			return true;
 		}
+
+		// The rest of the selection manager: the stand-in's own selection does not go through these.
+		bool Infragistics.Shared.ISelectionManager.ActivateItem(Infragistics.Shared.ISelectableItem item) { return true; }
+		bool Infragistics.Shared.ISelectionManager.UnselectItem(Infragistics.Shared.ISelectableItem item, bool clearExistingSelection) { return false; }
+		bool Infragistics.Shared.ISelectionManager.SelectRange(Infragistics.Shared.ISelectableItem item, bool clearExistingSelection) { return false; }
+		bool Infragistics.Shared.ISelectionManager.UnselectRange(Infragistics.Shared.ISelectableItem item, bool clearExistingSelection) { return false; }
+		void Infragistics.Shared.ISelectionManager.SetPivotItem(Infragistics.Shared.ISelectableItem item, bool isRangeSelect) { }
+		Infragistics.Shared.ISelectableItem Infragistics.Shared.ISelectionManager.GetPivotItem(Infragistics.Shared.ISelectableItem item) { return null; }
+		void Infragistics.Shared.ISelectionManager.OnMouseUp(ref Infragistics.Win.MouseMessageInfo msginfo) { }
+		bool Infragistics.Shared.ISelectionManager.IsMaxSelectedItemsExceeded(Infragistics.Shared.ISelectableItem item) { return false; }
+		void Infragistics.Shared.ISelectionManager.ClearInitialSelection() { }
+		void Infragistics.Shared.ISelectionManager.SetInitialSelection(Infragistics.Shared.ISelectableItem item) { }
+		Infragistics.Shared.ISelectionStrategy Infragistics.Shared.ISelectionManager.GetSelectionStrategy(Infragistics.Shared.ISelectableItem item) { return null; }
+		bool Infragistics.Shared.ISelectionManager.IsItemSelectableWithCurrentSelection(Infragistics.Shared.ISelectableItem item) { return true; }
+		System.Windows.Forms.Control Infragistics.Shared.ISelectionManager.GetControl() { return this; }
+		Infragistics.Shared.ISelectableItem Infragistics.Shared.ISelectionManager.ItemNearestPoint(System.Drawing.Point point, Infragistics.Shared.ISelectableItem item) { return null; }
+		void Infragistics.Shared.ISelectionManager.DoDragScrollVertical(int timerInterval) { }
+		void Infragistics.Shared.ISelectionManager.DoDragScrollHorizontal(int timerInterval) { }
+		bool Infragistics.Shared.ISelectionManager.DoesDragNeedScrollVertical(System.Drawing.Point mouseLoc, ref int timerInterval) { return false; }
+		bool Infragistics.Shared.ISelectionManager.DoesDragNeedScrollHorizontal(System.Drawing.Point mouseLoc, ref int timerInterval) { return false; }
+		void Infragistics.Shared.ISelectionManager.EnterSnakingMode(Infragistics.Shared.ISelectableItem item) { }
+		void Infragistics.Shared.ISelectionManager.TranslateItem(ref Infragistics.Shared.ISelectableItem item) { }
+		bool Infragistics.Shared.ISelectionManager.OnDragStart(Infragistics.Shared.ISelectableItem item, System.Drawing.Point mousePosition) { return false; }
+		void Infragistics.Shared.ISelectionManager.OnDragMove(ref Infragistics.Win.MouseMessageInfo msginfo) { }
+		void Infragistics.Shared.ISelectionManager.OnDragEnd(bool cancelled) { }
 
 		private const int DescriptorWidth = 50;
 		private const int SlotHeight = 18;

@@ -16,6 +16,151 @@ namespace Infragistics.Win.UltraWinSchedule
 			}
 		}
 
+		/// <summary>Whether the control shows and selects the calendar's AlternateSelectedDateRanges (kept).</summary>
+		public bool UseAlternateSelectedDateRanges { get; set; }
+
+		private Infragistics.Shared.ISelectionStrategy selectionStrategy;
+
+		/// <summary>The strategy selecting the control's days (an extended one, for a control that is its own selection manager).</summary>
+		public Infragistics.Shared.ISelectionStrategy SelectionStrategy
+		{
+			get { return this.selectionStrategy ?? (this.selectionStrategy = new SelectionStrategyExtended(this as Infragistics.Shared.ISelectionManager)); }
+		}
+
+		/// <summary>The control showing the months (the stand-in shows them itself).</summary>
+		public System.Windows.Forms.Control MonthCalendarControl
+		{
+			get { return this; }
+		}
+
+		/// <summary>The element covering the months shown.</summary>
+		public Infragistics.Win.UIElement CalendarControlUIElement()
+		{
+			return this.UIElement;
+		}
+
+		/// <summary>The months shown, in order.</summary>
+		public System.Collections.ObjectModel.ReadOnlyCollection<MonthViewMulti.VisibleMonth> VisibleMonths
+		{
+			get
+			{
+				System.Collections.Generic.List<MonthViewMulti.VisibleMonth> months = new System.Collections.Generic.List<MonthViewMulti.VisibleMonth>();
+				MonthViewMulti.UltraMonthViewMultiUIElement element = this.UIElement;
+				element.VerifyChildElements();
+				foreach (Infragistics.Win.UIElement child in element.ChildElements)
+					if (child is MonthViewMulti.MonthUIElement)
+						months.Add(((MonthViewMulti.MonthUIElement)child).VisibleMonth);
+				return months.AsReadOnly();
+			}
+		}
+
+		/// <summary>The month shown at the point, or null.</summary>
+		public Month GetMonthFromPoint(int x, int y)
+		{
+			MonthViewMulti.MonthUIElement month = this.FindElement<MonthViewMulti.MonthUIElement>(this.UIElement, new System.Drawing.Point(x, y), false);
+			return month == null ? null : month.VisibleMonth.Month;
+		}
+
+		/// <summary>The day (not trailing) shown at the point or nearest to it in the element, or null.</summary>
+		public Infragistics.Shared.ISelectableItem DayNearestPoint(System.Drawing.Point point, Infragistics.Win.UIElement element, Infragistics.Shared.ISelectableItem pivotItem)
+		{
+			MonthViewMulti.DayUIElement day = this.FindElement<MonthViewMulti.DayUIElement>(element ?? this.UIElement, point, true);
+			return day == null ? null : day.Day;
+		}
+
+		/// <summary>The week shown at the point or nearest to it in the element, or null.</summary>
+		public Infragistics.Shared.ISelectableItem WeekNearestPoint(System.Drawing.Point point, Infragistics.Win.UIElement element)
+		{
+			MonthViewMulti.WeekUIElement week = this.FindElement<MonthViewMulti.WeekUIElement>(element ?? this.UIElement, point, true);
+			return week == null ? null : week.Week;
+		}
+
+		/// <summary>The element of the type holding the point, else (when nearest is set) the one whose centre is nearest.</summary>
+		private T FindElement<T>(Infragistics.Win.UIElement root, System.Drawing.Point point, bool nearest) where T : Infragistics.Win.UIElement
+		{
+			root.VerifyChildElements();
+			T best = null;
+			double bestDistance = double.MaxValue;
+			System.Collections.Generic.Stack<Infragistics.Win.UIElement> stack = new System.Collections.Generic.Stack<Infragistics.Win.UIElement>();
+			stack.Push(root);
+			while (stack.Count > 0)
+			{
+				Infragistics.Win.UIElement element = stack.Pop();
+				T candidate = element as T;
+				MonthViewMulti.DayUIElement day = element as MonthViewMulti.DayUIElement;
+				if (candidate != null && (day == null || !day.IsTrailingDay))
+				{
+					if (element.Rect.Contains(point))
+						return candidate;
+					double dx = element.Rect.X + element.Rect.Width / 2.0 - point.X, dy = element.Rect.Y + element.Rect.Height / 2.0 - point.Y;
+					double distance = dx * dx + dy * dy;
+					if (nearest && distance < bestDistance)
+					{
+						best = candidate;
+						bestDistance = distance;
+					}
+				}
+				foreach (Infragistics.Win.UIElement child in element.ChildElements)
+					stack.Push(child);
+			}
+			return best;
+		}
+
+		private Infragistics.Shared.ISelectableItem dragItem;
+		private Infragistics.Shared.ISelectableItem lastDragItem;
+
+		/// <summary>A control that is its own selection manager is driven as a selection strategy would: a left press on
+		/// a day (or on a week's number) makes it the pivot (kept with Shift) and selects from the pivot to it (adding to
+		/// the selection with Ctrl), a drag selects from the pivot to the day or week nearest the mouse, the release ends
+		/// the selection.</summary>
+		protected override void OnMouseDown(System.Windows.Forms.MouseEventArgs e)
+		{
+			base.OnMouseDown(e);
+			Infragistics.Shared.ISelectionManager manager = this as Infragistics.Shared.ISelectionManager;
+			if (manager == null || e.Button != System.Windows.Forms.MouseButtons.Left)
+				return;
+			MonthViewMulti.DayUIElement day = this.FindElement<MonthViewMulti.DayUIElement>(this.UIElement, e.Location, false);
+			MonthViewMulti.WeekUIElement week = day == null ? this.FindElement<MonthViewMulti.WeekUIElement>(this.UIElement, e.Location, false) : null;
+			Infragistics.Shared.ISelectableItem item = day != null ? (Infragistics.Shared.ISelectableItem)day.Day : week != null ? week.Week : null;
+			this.dragItem = this.lastDragItem = item;
+			if (item == null)
+				return;
+			bool shift = (System.Windows.Forms.Control.ModifierKeys & System.Windows.Forms.Keys.Shift) != 0;
+			bool control = (System.Windows.Forms.Control.ModifierKeys & System.Windows.Forms.Keys.Control) != 0;
+			manager.SetInitialSelection(item);
+			manager.SetPivotItem(item, shift);
+			if (manager.ActivateItem(item))
+				manager.SelectItem(item, !control);
+			else
+				manager.SelectRange(item, !control);
+			this.Invalidate();
+		}
+
+		protected override void OnMouseMove(System.Windows.Forms.MouseEventArgs e)
+		{
+			base.OnMouseMove(e);
+			Infragistics.Shared.ISelectionManager manager = this as Infragistics.Shared.ISelectionManager;
+			if (manager == null || this.dragItem == null || e.Button != System.Windows.Forms.MouseButtons.Left)
+				return;
+			Infragistics.Shared.ISelectableItem item = manager.ItemNearestPoint(e.Location, this.dragItem);
+			if (item == null || item == this.lastDragItem || !manager.IsItemSelectableWithCurrentSelection(item))
+				return;
+			this.lastDragItem = item;
+			manager.SelectRange(item, (System.Windows.Forms.Control.ModifierKeys & System.Windows.Forms.Keys.Control) == 0);
+			this.Invalidate();
+		}
+
+		protected override void OnMouseUp(System.Windows.Forms.MouseEventArgs e)
+		{
+			base.OnMouseUp(e);
+			Infragistics.Shared.ISelectionManager manager = this as Infragistics.Shared.ISelectionManager;
+			if (manager == null || this.dragItem == null)
+				return;
+			this.dragItem = this.lastDragItem = null;
+			MouseMessageInfo info = new MouseMessageInfo { X = e.X, Y = e.Y, Buttons = e.Button };
+			manager.OnMouseUp(ref info);
+		}
+
 		/// <summary>Scrolls the month into view (the stand-in draws no months).</summary>
 		public void EnsureVisible(Month month)
 		{

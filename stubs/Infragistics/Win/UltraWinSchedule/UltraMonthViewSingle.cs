@@ -4,6 +4,12 @@ namespace Infragistics.Win.UltraWinSchedule
 	public class UltraMonthViewSingle : UltraMonthViewSingleBase
 	{
 		public int VisibleWeeks { get; set; }
+
+		/// <summary>Puts VisibleWeeks back to its default.</summary>
+		public void ResetVisibleWeeks()
+		{
+			this.VisibleWeeks = 0;
+		}
 		public WeekendDisplayStyleEnum WeekendDisplayStyle { get; set; }
 		public WeekHeaderDisplayStyle WeekHeaderDisplayStyle { get; set; }
 

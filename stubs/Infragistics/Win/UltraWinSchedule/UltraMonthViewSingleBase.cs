@@ -56,11 +56,62 @@ namespace Infragistics.Win.UltraWinSchedule
 		private const int HeaderHeight = 20;
 		private const int LineHeight = 16;
 
+		public UIElementBorderStyle BorderStyle { get; set; }
+		public ActivityDisplayStyleEnum ActivityDisplayStyle { get; set; } = ActivityDisplayStyleEnum.All;
+
+		public void ResetAppearance()
+		{
+			this.appearance = null;
+			this.Invalidate();
+		}
+
+		public event BeforeScrollEventHandler BeforeScroll;
+		public event AfterScrollEventHandler AfterScroll;
+
+		/// <summary>The first day shown once the view was scrolled (ScrollDayIntoView).</summary>
+		private System.DateTime? scrolledFirstDate;
+
+		/// <summary>The calendar's day shown first.</summary>
+		public Day FirstVisibleDay
+		{
+			get { return this.CalendarInfo.GetDay(this.FirstShownDate, true); }
+		}
+
+		public void ScrollDayIntoView(System.DateTime date)
+		{
+			this.ScrollDayIntoView(date, false);
+		}
+
+		/// <summary>Scrolls so that the week of the date is shown (the first week shown when scrollToTop is set or the
+		/// date is not in view); BeforeScroll (cancelable) and AfterScroll are raised around a scroll.</summary>
+		public void ScrollDayIntoView(System.DateTime date, bool scrollToTop)
+		{
+			System.DateTime first = this.FirstShownDate;
+			date = date.Date;
+			if (!scrollToTop && date >= first && date < first.AddDays(7 * this.WeeksShown))
+				return;
+			int back = ((int)date.DayOfWeek - (int)System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek + 7) % 7;
+			System.DateTime newFirst = date.AddDays(-back);
+			if (newFirst == first)
+				return;
+			BeforeScrollEventArgs before = new BeforeScrollEventArgs(newFirst);
+			if (this.BeforeScroll != null)
+				this.BeforeScroll(this, before);
+			if (before.Cancel)
+				return;
+			this.scrolledFirstDate = newFirst;
+			this.Invalidate();
+			if (this.AfterScroll != null)
+				this.AfterScroll(this, new AfterScrollEventArgs(first));
+		}
+
 		/// <summary>The first day shown.</summary>
 		private System.DateTime FirstShownDate
 		{
 			get
 			{
+				if (this.scrolledFirstDate.HasValue)
+					return this.scrolledFirstDate.Value;
 				System.DateTime today = System.DateTime.Today;
 				System.DateTime start = this is UltraWeekView ? today : new System.DateTime(today.Year, today.Month, 1);
 				int back = ((int)start.DayOfWeek - (int)System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek + 7) % 7;

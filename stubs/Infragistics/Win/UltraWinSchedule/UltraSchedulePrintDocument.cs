@@ -27,6 +27,10 @@ namespace Infragistics.Win.UltraWinSchedule
 		public UltraCalendarInfo CalendarInfo { get; set; }
 		public UltraCalendarLook CalendarLook { get; set; }
 		public SchedulePrintStyle PrintStyle { get; set; }
+		/// <summary>Specified prints the appointments from StartDate's day to EndDate's day only.</summary>
+		public SchedulePrintRange PrintRange { get; set; }
+		public DateTime StartDate { get; set; } = DateTime.Today;
+		public DateTime EndDate { get; set; } = DateTime.Today;
 		public PageSection Header { get; } = new PageSection();
 		public PageSection Footer { get; } = new PageSection();
 		public UltraDayView TemplateDayView { get; set; }
@@ -89,7 +93,8 @@ namespace Infragistics.Win.UltraWinSchedule
 			{
 				List<Appointment> appointments = new List<Appointment>();
 				foreach (Appointment appointment in this.CalendarInfo.Appointments)
-					appointments.Add(appointment);
+					if (this.PrintRange != SchedulePrintRange.Specified || (appointment.StartDateTime.Date >= this.StartDate.Date && appointment.StartDateTime.Date <= this.EndDate.Date))
+						appointments.Add(appointment);
 				appointments.Sort((a, b) => a.StartDateTime.CompareTo(b.StartDateTime));
 				foreach (Appointment appointment in appointments)
 					this.lines.Add(appointment.StartDateTime.ToString("g") + " - " + appointment.EndDateTime.ToString("g") + "   " + appointment.Subject);

@@ -3,7 +3,7 @@ using System;
 
 namespace Infragistics.Win.UltraWinSchedule
 {
-	public class VisibleDay : Infragistics.Win.ISelectableItem
+	public class VisibleDay : Infragistics.Shared.ISelectableItem
 	{
 		internal VisibleDay(UltraDayView dayView, DateTime date)
 		{
@@ -19,9 +19,9 @@ namespace Infragistics.Win.UltraWinSchedule
 			get { return this.DayView.SelectedVisibleDays.Contains(this); }
 		}
 
-		bool Infragistics.Win.ISelectableItem.IsDraggable { get { return false; } }
-		bool Infragistics.Win.ISelectableItem.IsSelectable { get { return true; } }
-		bool Infragistics.Win.ISelectableItem.IsSelected { get { return this.Selected; } }
-		bool Infragistics.Win.ISelectableItem.IsTabStop { get { return false; } }
+		bool Infragistics.Shared.ISelectableItem.IsDraggable { get { return false; } }
+		bool Infragistics.Shared.ISelectableItem.IsSelectable { get { return true; } }
+		bool Infragistics.Shared.ISelectableItem.IsSelected { get { return this.Selected; } }
+		bool Infragistics.Shared.ISelectableItem.IsTabStop { get { return false; } }
 	}
 }

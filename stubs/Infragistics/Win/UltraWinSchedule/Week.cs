@@ -4,7 +4,7 @@ using System.Globalization;
 
 namespace Infragistics.Win.UltraWinSchedule
 {
-	public class Week
+	public class Week : Infragistics.Shared.ISelectableItem
 	{
 		internal Week(DateTime firstDate)
 		{
@@ -14,6 +14,17 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		public DateTime FirstDate { get; private set; }
+
+		/// <summary>The week's seventh day.</summary>
+		public DateTime LastDate
+		{
+			get { return this.FirstDate.AddDays(6); }
+		}
+
+		bool Infragistics.Shared.ISelectableItem.IsDraggable { get { return false; } }
+		bool Infragistics.Shared.ISelectableItem.IsSelectable { get { return this.Enabled; } }
+		bool Infragistics.Shared.ISelectableItem.IsSelected { get { return false; } }
+		bool Infragistics.Shared.ISelectableItem.IsTabStop { get { return false; } }
 		public int WeekNumber { get; private set; }
 		public Year Year { get; private set; }
 		public bool Enabled { get; set; } = true;

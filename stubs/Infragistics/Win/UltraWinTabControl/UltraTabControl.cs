@@ -52,6 +52,8 @@ namespace Infragistics.Win.UltraWinTabControl
 		public SharedControlsCollection SharedControls { get; } = new SharedControlsCollection();
 		public Appearance SelectedTabAppearance { get; set; } = new Appearance();
 		public Appearance ClientAreaAppearance { get; set; } = new Appearance();
+		/// <summary>The name of the style set of the loaded style library the control takes its look from.</summary>
+		public string StyleSetName { get; set; }
 		public UltraTabControlStyle Style { get; set; }
 		public TabPageMargins TabPageMargins { get; } = new TabPageMargins();
 		public ViewStyle ViewStyle { get; set; }

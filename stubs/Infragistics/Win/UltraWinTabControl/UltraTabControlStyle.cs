@@ -23,5 +23,6 @@ namespace Infragistics.Win.UltraWinTabControl
 		FlatThin,
 		FlatThick,
 		Office2010Backstage,
+		VisualStudio,
 	}
 }

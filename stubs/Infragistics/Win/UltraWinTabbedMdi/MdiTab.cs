@@ -18,5 +18,29 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 
 		/// <summary>What a StoreTab handler keeps with the tab in a saved layout (the stand-in saves text).</summary>
 		public object PersistedInfo { get; set; }
+
+		/// <summary>Whether the tab was added by code rather than made for an MDI child form (the stand-in makes form tabs only).</summary>
+		public bool IsCustomTab { get; internal set; }
+
+		/// <summary>The manager keeping the tab (none for the tabs handed to StoreTab/RestoreTab).</summary>
+		internal UltraTabbedMdiManager Manager { get; set; }
+
+		/// <summary>Moves the tab into a new group made at the position; returns the group (none when the tab can't move).</summary>
+		public MdiTabGroup MoveToNewGroup(MdiTabGroupPosition position)
+		{
+			return this.Manager != null ? this.Manager.MoveTabToNewGroup(this, position) : null;
+		}
+
+		/// <summary>Moves the tab into the group at the position (relative to its own group); nothing happens when there is none.</summary>
+		public void MoveToGroup(MdiTabGroupPosition position)
+		{
+			if (this.Manager != null)
+				this.Manager.MoveTabToGroup(this, position);
+		}
+
+		public override string ToString()
+		{
+			return this.TextResolved ?? base.ToString();
+		}
 	}
 }

@@ -9,5 +9,8 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		public MdiTabGroup Parent { get; internal set; }
 		public MdiTabSettings TabSettings { get; } = new MdiTabSettings();
 		public MdiTabGroupSettings Settings { get; } = new MdiTabGroupSettings();
+
+		/// <summary>The tabs the group shows.</summary>
+		public MdiTabsCollection Tabs { get; } = new MdiTabsCollection();
 	}
 }

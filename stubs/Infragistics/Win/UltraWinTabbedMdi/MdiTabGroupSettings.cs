@@ -173,5 +173,32 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		public Appearance TabAreaAppearance { get; } = new Appearance();
 
 		public Appearance TabListButtonAppearance { get; } = new Appearance();
+
+		/// <summary>Sets each setting back to its default (the manager's Reset).</summary>
+		internal void Reset()
+		{
+			this.TabStyle = default(Infragistics.Win.UltraWinTabs.TabStyle);
+			this.TabsPerRow = default(int);
+			this.TabSizing = default(Infragistics.Win.UltraWinTabs.TabSizing);
+			this.TabOrientation = default(Infragistics.Win.UltraWinTabs.TabOrientation);
+			this.TextOrientation = default(Infragistics.Win.UltraWinTabs.TextOrientation);
+			this.ShowPartialTabs = default(DefaultableBoolean);
+			this.CloseButtonLocation = default(Infragistics.Win.UltraWinTabs.TabCloseButtonLocation);
+			this.InterTabSpacing = default(DefaultableInteger);
+			this.TabHeight = default(int);
+			this.MinTabWidth = default(int);
+			this.MaxTabWidth = default(int);
+			this.TabPadding = default(System.Drawing.Size);
+			this.ScrollArrowStyle = default(Infragistics.Win.UltraWinTabs.ScrollArrowStyle);
+			this.ScrollButtons = default(Infragistics.Win.UltraWinTabs.DefaultableTabScrollButtons);
+			this.ScrollTrackExtent = default(int);
+			this.ScrollButtonTypes = default(Infragistics.Win.UltraWinTabs.ScrollButtonTypes);
+			this.AllowDrop = default(DefaultableBoolean);
+			this.ShowButtonSeparators = default(DefaultableBoolean);
+			this.AutoSelect = default(DefaultableBoolean);
+			this.ButtonStyle = default(UIElementButtonStyle);
+			this.TabButtonStyle = default(UIElementButtonStyle);
+			this.ShowTabListButton = default(DefaultableBoolean);
+		}
 	}
 }

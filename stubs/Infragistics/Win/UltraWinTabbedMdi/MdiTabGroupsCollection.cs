@@ -8,5 +8,15 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		public MdiTabGroupsCollection() : base(new System.Collections.Generic.List<MdiTabGroup>())
 		{
 		}
+
+		internal void Insert(int index, MdiTabGroup group)
+		{
+			this.Items.Insert(index, group);
+		}
+
+		internal bool Remove(MdiTabGroup group)
+		{
+			return this.Items.Remove(group);
+		}
 	}
 }

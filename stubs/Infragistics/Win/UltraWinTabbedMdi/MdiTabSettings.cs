@@ -69,5 +69,18 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		public Appearance HotTrackTabAppearance { get; } = new Appearance();
 
 		public Appearance TabAppearance { get; } = new Appearance();
+
+		/// <summary>Sets each setting back to its default (the manager's Reset).</summary>
+		internal void Reset()
+		{
+			this.AllowDrag = default(MdiTabDragStyle);
+			this.DisplayFormIcon = default(DefaultableBoolean);
+			this.TabCloseAction = default(MdiTabCloseAction);
+			this.CloseButtonAlignment = default(Infragistics.Win.UltraWinTabs.TabCloseButtonAlignment);
+			this.CloseButtonVisibility = default(Infragistics.Win.UltraWinTabs.TabCloseButtonVisibility);
+			this.AllowClose = default(DefaultableBoolean);
+			this.HotTrack = default(DefaultableBoolean);
+			this.TabWidth = default(int);
+		}
 	}
 }

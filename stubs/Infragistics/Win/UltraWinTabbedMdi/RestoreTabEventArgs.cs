@@ -16,5 +16,8 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 
 		/// <summary>The form a handler opens for the tab (none: the tab is dropped).</summary>
 		public Form Form { get; set; }
+
+		/// <summary>Whether the tab's form was visible when the layout was saved.</summary>
+		public bool WasVisible { get; internal set; } = true;
 	}
 }

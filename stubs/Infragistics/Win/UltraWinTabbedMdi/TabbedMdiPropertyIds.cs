@@ -50,6 +50,8 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		AutoSelect,
 		ButtonStyle,
 		TabButtonStyle,
-		ShowTabListButton
+		ShowTabListButton,
+		TabGroups,
+		Tabs
 	}
 }

@@ -85,5 +85,6 @@ namespace Infragistics.Win.UltraWinToolbars
         NoBorders,
         RoundedTopCornersWithBorder,
         RoundedWithWindowRegion,
+        ClientAreaAligned,
     }
 }

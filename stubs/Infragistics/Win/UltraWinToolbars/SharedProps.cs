@@ -9,6 +9,8 @@ namespace Infragistics.Win.UltraWinToolbars
 		/// <summary>The letters that pick it from the keyboard when key tips show.</summary>
 		public string KeyTip { get; set; }
 		public bool Visible { get; set; } = true;
+		/// <summary>The tool's width where the tool has one (combo boxes, text boxes); 0 until set.</summary>
+		public int Width { get; set; }
 		public bool Enabled { get; set; } = true;
 		public bool Spring { get; set; }
 		public object Tag { get; set; }

@@ -18,6 +18,8 @@ namespace Infragistics.Win.UltraWinToolbars
 		public System.Drawing.Size FloatingSize { get; set; }
 		public DockedPosition DockedPosition { get; set; }
 		public bool IsMainMenuBar { get; set; }
+		public bool Visible { get; set; } = true;
+		public ToolbarSettings Settings { get; } = new ToolbarSettings();
 
 		public ToolsCollection NonInheritedTools
 		{

@@ -443,7 +443,7 @@ namespace Infragistics.Guidance.Documents
             report.Info.AddProperty("Name", "John");
             report.Info.AddProperty("ID", "203-897-349-8723");
 
-            this.AddContentToReport(Strings.CustomProperties_Description);
+            AddContentToReport(Strings.CustomProperties_Description);
 
             this.PublishReport();
             this.OpenReport();
@@ -2765,7 +2765,7 @@ namespace Infragistics.Guidance.Documents
             report.Preferences.PDF.Signature.Location = Strings.Signature_USA;
             report.Preferences.PDF.Signature.ContactInfo = Strings.Signature_Phone;
 
-            this.AddContentToReport(Strings.Signature_Signed);
+            AddContentToReport(Strings.Signature_Signed);
 
             this.PublishReport();
             this.OpenReport();
@@ -3327,7 +3327,7 @@ namespace Infragistics.Guidance.Documents
             report.Preferences.PDF.Viewer.HideToolbar = true;
             report.Preferences.PDF.Viewer.HideWindowUI = true;
 
-            this.AddContentToReport(Strings.ViewerPreferences_Description);
+            AddContentToReport(Strings.ViewerPreferences_Description);
 
             this.PublishReport();
             this.OpenReport();

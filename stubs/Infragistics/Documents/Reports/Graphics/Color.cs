@@ -8,7 +8,28 @@ namespace Infragistics.Documents.Reports.Graphics
 			this.Native = color;
 		}
 
+		public Color(int red, int green, int blue)
+			: this(System.Drawing.Color.FromArgb(red, green, blue))
+		{
+		}
+
+		public Color(byte red, byte green, byte blue)
+			: this(System.Drawing.Color.FromArgb(red, green, blue))
+		{
+		}
+
 		public System.Drawing.Color Native { get; private set; }
+
+		public override bool Equals(object obj)
+		{
+			Color other = obj as Color;
+			return other != null && other.Native.ToArgb() == this.Native.ToArgb();
+		}
+
+		public override int GetHashCode()
+		{
+			return this.Native.ToArgb();
+		}
 
 		/// <summary>The colour as #RRGGBB.</summary>
 		public string ToHex()

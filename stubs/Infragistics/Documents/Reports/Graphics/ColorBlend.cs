@@ -9,6 +9,10 @@ namespace Infragistics.Documents.Reports.Graphics
 		private readonly List<float> positions = new List<float>();
 
 		/// <summary>The GDI+ blend gives the capacity only; colours are added with Add.</summary>
+		public ColorBlend()
+		{
+		}
+
 		public ColorBlend(System.Drawing.Drawing2D.ColorBlend blend)
 		{
 		}

@@ -5,6 +5,8 @@ namespace Infragistics.Documents.Reports.Graphics
 	{
 		Solid,
 		Dash,
-		Dot
+		Dot,
+		DashDot,
+		DashDotDot
 	}
 }

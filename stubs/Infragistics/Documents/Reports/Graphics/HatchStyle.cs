@@ -3,6 +3,10 @@ namespace Infragistics.Documents.Reports.Graphics
 {
 	public enum HatchStyle
 	{
-		Horizontal
+		Horizontal,
+		BackwardDiagonal,
+		Cross,
+		DiagonalCross,
+		DiagonalBrick
 	}
 }

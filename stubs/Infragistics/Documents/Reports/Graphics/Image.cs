@@ -9,7 +9,25 @@ namespace Infragistics.Documents.Reports.Graphics
 			this.TransparentColor = transparentColor;
 		}
 
+		/// <summary>An image read from a file (read through the managed file API, so the path may use either separator).</summary>
+		public Image(string fileName)
+			: this(System.Drawing.Image.FromStream(new System.IO.MemoryStream(System.IO.File.ReadAllBytes(fileName))), null)
+		{
+		}
+
 		public System.Drawing.Image Native { get; private set; }
+
+		/// <summary>The width in pixels.</summary>
+		public int Width
+		{
+			get { return this.Native.Width; }
+		}
+
+		/// <summary>The height in pixels.</summary>
+		public int Height
+		{
+			get { return this.Native.Height; }
+		}
 		public Color TransparentColor { get; private set; }
 		public ImagePreferences Preferences { get; } = new ImagePreferences();
 		public Infragistics.Documents.Reports.Utils.FileBuffer FileBuffer { get; private set; }

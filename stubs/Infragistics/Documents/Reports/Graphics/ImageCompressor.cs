@@ -3,6 +3,7 @@ namespace Infragistics.Documents.Reports.Graphics
 {
 	public enum ImageCompressor
 	{
-		Flate
+		Flate,
+		JPEG
 	}
 }

@@ -4,5 +4,7 @@ namespace Infragistics.Documents.Reports.Graphics
 	public class ImagePreferences
 	{
 		public ImageCompressor Compressor { get; set; }
+
+		public ImageConverter Converter { get; set; }
 	}
 }

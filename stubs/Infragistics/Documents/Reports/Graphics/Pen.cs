@@ -9,6 +9,23 @@ namespace Infragistics.Documents.Reports.Graphics
 			this.DashStyle = dashStyle;
 		}
 
+		public Pen(Color color)
+			: this(color, DashStyle.Solid)
+		{
+		}
+
+		public Pen(Color color, float width)
+			: this(color, DashStyle.Solid)
+		{
+			this.Width = width;
+		}
+
+		public Pen(Color color, float width, DashStyle dashStyle)
+			: this(color, dashStyle)
+		{
+			this.Width = width;
+		}
+
 		public Color Color { get; private set; }
 		public DashStyle DashStyle { get; private set; }
 		public float Width { get; set; } = 1;

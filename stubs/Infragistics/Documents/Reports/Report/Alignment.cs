@@ -8,6 +8,9 @@ namespace Infragistics.Documents.Reports.Report
 		Right,
 		Top,
 		Middle,
-		Bottom
+		Bottom,
+		Justify,
+		Near,
+		Far
 	}
 }

@@ -16,6 +16,11 @@ namespace Infragistics.Documents.Reports.Report
 			this.Drawing = drawing;
 		}
 
+		public Background(Color color)
+			: this(new SolidColorBrush(color))
+		{
+		}
+
 		public Brush Brush { get; private set; }
 		public IDrawing Drawing { get; private set; }
 	}

@@ -3,6 +3,16 @@ namespace Infragistics.Documents.Reports.Report
 {
 	public class ContentAlignment
 	{
+		public ContentAlignment()
+		{
+		}
+
+		public ContentAlignment(Alignment horizontal, Alignment vertical)
+		{
+			this.Horizontal = horizontal;
+			this.Vertical = vertical;
+		}
+
 		public Alignment Horizontal { get; set; }
 		public Alignment Vertical { get; set; } = Alignment.Top;
 

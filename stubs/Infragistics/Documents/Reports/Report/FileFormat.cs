@@ -3,6 +3,9 @@ namespace Infragistics.Documents.Reports.Report
 {
 	public enum FileFormat
 	{
-		PDF
+		PDF,
+		XPS,
+		TXT,
+		Text
 	}
 }

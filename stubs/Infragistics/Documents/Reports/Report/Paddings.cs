@@ -11,6 +11,30 @@ namespace Infragistics.Documents.Reports.Report
 			this.Bottom = bottom;
 		}
 
+		public Paddings()
+		{
+		}
+
+		public Paddings(float all)
+		{
+			this.All = all;
+		}
+
+		public float All
+		{
+			set { this.Left = this.Top = this.Right = this.Bottom = value; }
+		}
+
+		public float Horizontal
+		{
+			set { this.Left = this.Right = value; }
+		}
+
+		public float Vertical
+		{
+			set { this.Top = this.Bottom = value; }
+		}
+
 		public float Left { get; set; }
 		public float Right { get; set; }
 		public float Top { get; set; }

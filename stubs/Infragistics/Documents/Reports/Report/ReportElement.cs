@@ -14,6 +14,8 @@ namespace Infragistics.Documents.Reports.Report
 		public Borders Borders { get; set; }
 		public Width Width { get; set; }
 		public Height Height { get; set; }
+		public Margins Margins { get; set; } = new Margins(0);
+		public Paddings Paddings { get; set; } = new Paddings(0);
 
 		internal T Add<T>(T item) where T : ReportElement
 		{
@@ -55,6 +57,90 @@ namespace Infragistics.Documents.Reports.Report
 		public ISite AddSite()
 		{
 			return this.Add(new SiteElement());
+		}
+
+		public List.IList AddList()
+		{
+			return this.Add(new List.ListElement());
+		}
+
+		public IContainer AddContainer(string name)
+		{
+			return this.Add(new ContainerElement());
+		}
+
+		/// <summary>Content shown where the container fits on the page (fit true) or where it does not (fit false); the stand-in always shows the fitting case.</summary>
+		public ICondition AddCondition(IContainer container, bool fit)
+		{
+			ContainerElement condition = new ContainerElement();
+			return fit ? this.Add(condition) : condition;
+		}
+
+		public void AddPageBreak()
+		{
+			this.Add(new PageBreakElement());
+		}
+
+		public IGap AddGap()
+		{
+			return this.Add(new ContainerElement());
+		}
+
+		public IStretcher AddStretcher()
+		{
+			return this.Add(new ContainerElement());
+		}
+
+		public IRule AddRule()
+		{
+			return this.Add(new RuleElement());
+		}
+
+		public IRotator AddRotator()
+		{
+			return this.Add(new ContainerElement());
+		}
+
+		public Flow.IFlow AddFlow()
+		{
+			return this.Add(new Flow.FlowElement());
+		}
+
+		public IGroup AddGroup()
+		{
+			return this.Add(new ContainerElement());
+		}
+
+		public Segment.ISegment AddSegment()
+		{
+			return this.Add(new Segment.SegmentElement());
+		}
+
+		public IMetafile AddMetafile(Infragistics.Documents.Reports.Graphics.Metafile metafile)
+		{
+			return this.Add(new ImageElement(new Infragistics.Documents.Reports.Graphics.Image(metafile.Native, null)));
+		}
+
+		public QuickText.IQuickText AddQuickText(string text)
+		{
+			QuickText.QuickTextElement element = this.Add(new QuickText.QuickTextElement());
+			element.AddContent(text);
+			return element;
+		}
+
+		public IImage AddQuickImage(Infragistics.Documents.Reports.Graphics.Image image)
+		{
+			return this.AddImage(image);
+		}
+
+		public QuickList.IQuickList AddQuickList()
+		{
+			return this.Add(new QuickList.QuickListElement());
+		}
+
+		public QuickTable.IQuickTable AddQuickTable()
+		{
+			return this.Add(new QuickTable.QuickTableElement());
 		}
 
 		public void AddDummy()

@@ -21,6 +21,10 @@ namespace Infragistics.Documents.Reports.Report
 		{
 			public float Height;
 			public Action<XGraphics, float> Draw;
+			/// <summary>A page break: the next strip starts a new page.</summary>
+			public bool NewPage;
+			/// <summary>A page of its own (drawn on a page of its size).</summary>
+			public PageArea OwnPage;
 		}
 
 		private const float DefaultFontSize = 8.25f;
@@ -31,18 +35,54 @@ namespace Infragistics.Documents.Reports.Report
 				GlobalFontSettings.FontResolver = new PdfSharp.Snippets.Font.FailsafeFontResolver();
 			PdfDocument document = new PdfDocument();
 			XGraphics measure = XGraphics.CreateMeasureContext(new XSize(10000, 10000), XGraphicsUnit.Point, XPageDirection.Downwards);
+			List<KeyValuePair<PdfPage, Section.SectionElement>> numberedPages = new List<KeyValuePair<PdfPage, Section.SectionElement>>();
 			foreach (Section.SectionElement section in report.Sections)
-				WriteSection(document, section, measure);
+				WriteSection(document, section, measure, numberedPages);
 			if (document.PageCount == 0)
 				document.AddPage();
+			DrawPageNumbers(document, numberedPages);
+			WriteDocumentSettings(report, document);
 			document.Save(stream, false);
 		}
 
-		private static void WriteSection(PdfDocument document, Section.SectionElement section, XGraphics measure)
+		/// <summary>The report's information, custom properties, viewer preferences and attached files.</summary>
+		private static void WriteDocumentSettings(Report report, PdfDocument document)
+		{
+			document.Info.Title = report.Info.Title ?? string.Empty;
+			document.Info.Author = report.Info.Author ?? string.Empty;
+			document.Info.Creator = report.Info.Creator ?? string.Empty;
+			document.Info.Subject = report.Info.Subject ?? string.Empty;
+			document.Info.Keywords = report.Info.Keywords ?? string.Empty;
+			if (report.Info.Copyright != null)
+				document.Info.Elements.SetString("/Copyright", report.Info.Copyright);
+			foreach (KeyValuePair<string, string> property in report.Info.Properties)
+				document.Info.Elements.SetString("/" + property.Key, property.Value);
+			Preferences.PDF.ViewerPreferences viewer = report.Preferences.PDF.Viewer;
+			document.ViewerPreferences.HideMenubar = viewer.HideMenubar;
+			document.ViewerPreferences.HideToolbar = viewer.HideToolbar;
+			document.ViewerPreferences.HideWindowUI = viewer.HideWindowUI;
+			foreach (Attachment attachment in report.Attachments)
+				document.AddEmbeddedFile(attachment.Name, attachment.FileName);
+		}
+
+		private static void WriteSection(PdfDocument document, Section.SectionElement section, XGraphics measure, List<KeyValuePair<PdfPage, Section.SectionElement>> pages)
 		{
 			float pageWidth = section.PageSize.Width, pageHeight = section.PageSize.Height;
+			if (section.PageOrientation == PageOrientation.Landscape)
+			{
+				pageWidth = section.PageSize.Height;
+				pageHeight = section.PageSize.Width;
+			}
 			Margins margins = section.PageMargins;
-			float left = margins.Left, top = margins.Top, bottom = pageHeight - margins.Bottom;
+			float areaTop = 0, areaBottom = 0;
+			foreach (PageArea area in section.PageAreas)
+			{
+				if (area.Kind == PageAreaKind.Header)
+					areaTop = Math.Max(areaTop, area.Height);
+				else if (area.Kind == PageAreaKind.Footer)
+					areaBottom = Math.Max(areaBottom, area.Height);
+			}
+			float left = margins.Left, top = margins.Top + areaTop, bottom = pageHeight - margins.Bottom - areaBottom;
 			float width = Math.Max(1, pageWidth - margins.Left - margins.Right);
 			List<Strip> header = new List<Strip>(), body = new List<Strip>();
 			foreach (ReportElement item in section.Items)
@@ -53,6 +93,7 @@ namespace Infragistics.Documents.Reports.Report
 					float bandWidth = Math.Min(width, Fixed(band.Width, width));
 					AddStrips(band.HeaderElement.Items, left, bandWidth, band.HeaderElement.Repeat ? header : body, measure);
 					AddStrips(band.Items, left, bandWidth, body, measure);
+					AddStrips(band.FooterElement.Items, left, bandWidth, body, measure);
 				}
 				else
 					AddStrips(new ReportElement[] { item }, left, width, body, measure);
@@ -64,15 +105,36 @@ namespace Infragistics.Documents.Reports.Report
 			float y = 0;
 			foreach (Strip strip in body)
 			{
+				if (strip.OwnPage != null)
+				{
+					if (g != null)
+						g.Dispose();
+					PdfPage own = document.AddPage();
+					own.Width = XUnit.FromPoint(strip.OwnPage.Width);
+					own.Height = XUnit.FromPoint(strip.OwnPage.Height);
+					using (XGraphics pageGraphics = XGraphics.FromPdfPage(own))
+						DrawElement(pageGraphics, strip.OwnPage.Site, new XRect(0, 0, strip.OwnPage.Width, strip.OwnPage.Height), null, measure);
+					g = null;
+					continue;
+				}
+				if (strip.NewPage)
+				{
+					if (g != null)
+						g.Dispose();
+					g = null;
+					continue;
+				}
 				if (g == null || (y + strip.Height > bottom && y > top + headerHeight))
 				{
 					if (g != null)
 						g.Dispose();
 					PdfPage page = document.AddPage();
+					pages.Add(new KeyValuePair<PdfPage, Section.SectionElement>(page, section));
 					page.Width = XUnit.FromPoint(pageWidth);
 					page.Height = XUnit.FromPoint(pageHeight);
 					g = XGraphics.FromPdfPage(page);
 					y = top;
+					DrawPageDecorations(g, section, document.PageCount, pageWidth, pageHeight, measure);
 					foreach (Strip headerStrip in header)
 					{
 						headerStrip.Draw(g, y);
@@ -111,7 +173,32 @@ namespace Infragistics.Documents.Reports.Report
 			{
 				Tree.TreeElement tree = item as Tree.TreeElement;
 				Table.TableElement table = item as Table.TableElement;
-				if (tree != null)
+				if (item is ContainerElement)
+				{
+					AddSpace(strips, item.Margins.Top);
+					AddStrips(((ContainerElement)item).Content, x, width, strips, measure);
+					AddSpace(strips, item.Margins.Bottom);
+				}
+				else if (item is PageBreakElement)
+					strips.Add(new Strip { Height = 0, NewPage = true, Draw = (g, y) => { } });
+				else if (item is PageAreaElement)
+					strips.Add(new Strip { Height = 0, OwnPage = ((PageAreaElement)item).Page, Draw = (g, y) => { } });
+				else if (item is List.ListElement)
+					AddListStrips((List.ListElement)item, x, width, strips, measure);
+				else if (item is ListingElement)
+					foreach (string line in ListingLines((ListingElement)item))
+						AddTextStrips(new Text.TextElement(line), x, width, strips, measure);
+				else if (item is RuleElement)
+				{
+					RuleElement rule = (RuleElement)item;
+					float ruleWidth = rule.Pen != null ? rule.Pen.Width : 1;
+					AddSpace(strips, rule.Margins.Top);
+					strips.Add(new Strip { Height = ruleWidth, Draw = (g, y) => g.DrawLine(ToXPen(rule.Pen), x + rule.Margins.Left, y + ruleWidth / 2, x + width - rule.Margins.Right, y + ruleWidth / 2) });
+					AddSpace(strips, rule.Margins.Bottom);
+				}
+				else if (item is Text.TextElement && !(item.Parent is SiteElement))
+					AddTextStrips((Text.TextElement)item, x, width, strips, measure);
+				else if (tree != null)
 					AddNodeStrips(tree.RootElement, x, width, strips, measure);
 				else if (table != null)
 					AddTableStrips(table, x, width, strips, measure);
@@ -119,9 +206,276 @@ namespace Infragistics.Documents.Reports.Report
 				{
 					ReportElement element = item;
 					float height = Measure(element, width, measure);
+					AddSpace(strips, element.Margins.Top);
 					strips.Add(new Strip { Height = height, Draw = (g, y) => DrawElement(g, element, new XRect(x, y, width, height), null) });
+					AddSpace(strips, element.Margins.Bottom);
 				}
 			}
+		}
+
+		/// <summary>A text on its own is wrapped to its width and written a line per strip (so it flows over pages), inside its margins and paddings.</summary>
+		private static void AddTextStrips(Text.TextElement text, float x, float width, List<Strip> strips, XGraphics measure)
+		{
+			float textWidth = Math.Min(width - text.Margins.Left - text.Margins.Right, Fixed(text.Width, width));
+			float inner = Math.Max(1, textWidth - text.Paddings.Left - text.Paddings.Right);
+			float textX = x + text.Margins.Left;
+			XFont font = GetFont(text.Style, text.Content);
+			List<string> lines = WrapLines(text.Content, font, inner, measure);
+			float lineHeight = (float)font.GetHeight() + text.Interval;
+			AddSpace(strips, text.Margins.Top);
+			if (text.Paddings.Top > 0)
+				strips.Add(new Strip { Height = text.Paddings.Top, Draw = (g, y) => DrawBackground(g, text, new XRect(textX, y, textWidth, text.Paddings.Top)) });
+			foreach (string line in lines)
+			{
+				string value = line;
+				strips.Add(new Strip
+				{
+					Height = lineHeight,
+					Draw = (g, y) =>
+					{
+						DrawBackground(g, text, new XRect(textX, y, textWidth, lineHeight));
+						if (text.Heading != TextHeading.None && (object)value == (object)lines[0] && g.PdfPage != null)
+							g.PdfPage.Owner.Outlines.Add(text.Content.Replace("\n", " "), g.PdfPage);
+						Text.TextElement lineText = new Text.TextElement(value) { Style = text.Style, Alignment = text.RawAlignment };
+						DrawText(g, lineText, new XRect(textX + text.Paddings.Left, y, inner, lineHeight), null);
+					}
+				});
+			}
+			if (text.Paddings.Bottom > 0)
+				strips.Add(new Strip { Height = text.Paddings.Bottom, Draw = (g, y) => DrawBackground(g, text, new XRect(textX, y, textWidth, text.Paddings.Bottom)) });
+			AddSpace(strips, text.Margins.Bottom);
+		}
+
+		/// <summary>Splits text into lines: at line breaks, and between words where a line gets wider than the width.</summary>
+		internal static List<string> WrapLines(string content, XFont font, double width, XGraphics measure)
+		{
+			List<string> lines = new List<string>();
+			foreach (string paragraph in content.Replace("\r", string.Empty).Split('\n'))
+			{
+				string line = string.Empty;
+				foreach (string word in paragraph.Split(' '))
+				{
+					string candidate = line.Length == 0 ? word : line + " " + word;
+					if (line.Length > 0 && measure.MeasureString(candidate, font).Width > width)
+					{
+						lines.Add(line);
+						line = word;
+					}
+					else
+						line = candidate;
+				}
+				lines.Add(line);
+			}
+			return lines;
+		}
+
+		/// <summary>Each item of a list starts with its bullet (or number), its content indented.</summary>
+		private static void AddListStrips(List.ListElement list, float x, float width, List<Strip> strips, XGraphics measure)
+		{
+			AddSpace(strips, list.Margins.Top + list.Paddings.Top);
+			for (int i = 0; i < list.Items.Count; i++)
+			{
+				if (i > 0)
+					AddSpace(strips, list.Interval);
+				List<Strip> own = new List<Strip>();
+				float indent = list.Bullets.Indent;
+				AddStrips(((ContainerElement)list.Items[i]).Content, x + indent, Math.Max(1, width - indent), own, measure);
+				string bullet = list.Bullets.GetText(i);
+				Text.Style bulletStyle = list.Bullets.Style;
+				float bulletX = x + Math.Max(0, list.Bullets.OffsetX - 10);
+				if (own.Count > 0)
+				{
+					Action<XGraphics, float> first = own[0].Draw;
+					float firstHeight = own[0].Height;
+					own[0].Draw = (g, y) =>
+					{
+						first(g, y);
+						DrawText(g, new Text.TextElement(bullet) { Style = bulletStyle }, new XRect(bulletX, y, Math.Max(10, indent - (bulletX - x)), firstHeight), null);
+					};
+				}
+				strips.AddRange(own);
+			}
+			AddSpace(strips, list.Margins.Bottom + list.Paddings.Bottom);
+		}
+
+		/// <summary>A table of contents lists the texts with a heading (indented by level); an index lists the texts of the targets, sorted.</summary>
+		private static List<string> ListingLines(ListingElement listing)
+		{
+			List<string> lines = new List<string>();
+			object parent = listing.Parent;
+			Section.SectionElement section = parent as Section.SectionElement;
+			if (section == null)
+				return lines;
+			foreach (Section.SectionElement each in section.Parent.Sections)
+				CollectListing(each, listing.Listing.IsIndex, lines);
+			if (listing.Listing.IsIndex)
+				lines.Sort(StringComparer.CurrentCultureIgnoreCase);
+			return lines;
+		}
+
+		private static void CollectListing(ReportElement element, bool index, List<string> lines)
+		{
+			Text.TextElement text = element as Text.TextElement;
+			if (text != null && index)
+				lines.AddRange(text.Targets);
+			else if (text != null && text.Heading != TextHeading.None)
+				lines.Add(new string(' ', 4 * ((int)text.Heading - 1)) + text.Content);
+			foreach (ReportElement item in element.Items)
+				CollectListing(item, index, lines);
+		}
+
+		/// <summary>Page borders, headers, footers, stationery, decorations and the page number of a new page.</summary>
+		private static void DrawPageDecorations(XGraphics g, Section.SectionElement section, int pageNumber, float pageWidth, float pageHeight, XGraphics measure)
+		{
+			Margins margins = section.PageMargins;
+			XRect inside = new XRect(margins.Left, margins.Top, pageWidth - margins.Left - margins.Right, pageHeight - margins.Top - margins.Bottom);
+			if (section.PageBorders != null && section.PageBorders.All != null)
+				g.DrawRectangle(ToXPen(section.PageBorders.All.Pen), inside);
+			foreach (PageArea area in section.PageAreas)
+			{
+				XRect rect = area.Kind == PageAreaKind.Header ? new XRect(inside.X, inside.Y, inside.Width, area.Height)
+					: area.Kind == PageAreaKind.Footer ? new XRect(inside.X, inside.Bottom - area.Height, inside.Width, area.Height)
+					: inside;
+				if (area.Kind == PageAreaKind.Decoration && area.Ranges.Count > 0 && !area.Ranges.Exists(r => pageNumber >= r[0] && pageNumber <= r[1]))
+					continue;
+				DrawElement(g, area.Site, rect, null, measure);
+			}
+		}
+
+		/// <summary>Writes the page numbers once all pages exist: numbered through the document where numbering continues, else within the section.</summary>
+		private static void DrawPageNumbers(PdfDocument document, List<KeyValuePair<PdfPage, Section.SectionElement>> pages)
+		{
+			for (int i = 0; i < pages.Count; i++)
+			{
+				Section.SectionElement section = pages[i].Value;
+				Section.PageNumbering numbering = section.PageNumbering;
+				if (numbering == null)
+					continue;
+				List<KeyValuePair<PdfPage, Section.SectionElement>> own = pages.FindAll(p => p.Value == section);
+				int pageNumber = numbering.Continue ? i + 1 : own.FindIndex(p => p.Key == pages[i].Key) + 1;
+				int total = numbering.Continue ? pages.Count : own.Count;
+				if (numbering.SkipFirst && pageNumber == 1)
+					continue;
+				using (XGraphics g = XGraphics.FromPdfPage(pages[i].Key, XGraphicsPdfPageOptions.Append))
+					DrawPageNumber(g, section, numbering, pageNumber, total, (float)pages[i].Key.Width.Point, (float)pages[i].Key.Height.Point);
+			}
+		}
+
+		private static void DrawPageNumber(XGraphics g, Section.SectionElement section, Section.PageNumbering numbering, int pageNumber, int total, float pageWidth, float pageHeight)
+		{
+			Margins margins = section.PageMargins;
+			XRect inside = new XRect(margins.Left, margins.Top, pageWidth - margins.Left - margins.Right, pageHeight - margins.Top - margins.Bottom);
+			{
+				string number = (numbering.Template ?? "[Page #]").Replace("[Page #]", pageNumber.ToString()).Replace("[TotalPages]", total.ToString());
+				Text.TextElement text = new Text.TextElement(number) { Style = numbering.Style };
+				text.Alignment = numbering.Alignment == PageNumberAlignment.Right ? TextAlignment.Right : numbering.Alignment == PageNumberAlignment.Center ? TextAlignment.Center : TextAlignment.Left;
+				DrawText(g, text, new XRect(inside.X + numbering.OffsetX, inside.Bottom - 20 + numbering.OffsetY, inside.Width, 20), null);
+			}
+		}
+
+		private static float MeasureWrapped(Text.TextElement text, float width, XGraphics measure)
+		{
+			XFont font = GetFont(text.Style, text.Content);
+			return (float)(font.GetHeight() * WrapLines(text.Content, font, width, measure).Count) + 2;
+		}
+
+		private static void DrawBackground(XGraphics g, ReportElement element, XRect rect)
+		{
+			if (element.Background != null && element.Background.Brush != null && rect.Width > 0 && rect.Height > 0)
+			{
+				XBrush brush = ToXBrush(element.Background.Brush, rect);
+				if (brush != null)
+					g.DrawRectangle(brush, rect);
+			}
+		}
+
+		/// <summary>Draws a shape of a site (positions from the site's top left).</summary>
+		private static void DrawShape(XGraphics g, Shapes.Shape shape, XRect site)
+		{
+			XPen pen = shape.Pen != null ? ToXPen(shape.Pen) : null;
+			XBrush brush = shape.Brush != null ? ToXBrush(shape.Brush, new XRect(site.X + shape.X, site.Y + shape.Y, Math.Max(1, shape.Width), Math.Max(1, shape.Height))) : null;
+			XGraphicsState state = g.Save();
+			g.TranslateTransform(site.X, site.Y);
+			if (shape.Angle != 0 && shape.Kind != Shapes.ShapeKind.Label)
+				g.RotateAtTransform(-shape.Angle, new XPoint(shape.X + shape.Width / 2, shape.Y + shape.Height / 2));
+			XRect box = new XRect(shape.X, shape.Y, Math.Max(0, shape.Width), Math.Max(0, shape.Height));
+			switch (shape.Kind)
+			{
+				case Shapes.ShapeKind.Rectangle:
+					if (shape.Radius > 0)
+						g.DrawRoundedRectangle(pen, brush, box, new XSize(shape.Radius * 2, shape.Radius * 2));
+					else
+						g.DrawRectangle(pen, brush, box);
+					break;
+				case Shapes.ShapeKind.Ellipse:
+					g.DrawEllipse(pen, brush, box);
+					break;
+				case Shapes.ShapeKind.Pie:
+					g.DrawPie(pen, brush, box, shape.StartAngle, shape.EndAngle - shape.StartAngle);
+					break;
+				case Shapes.ShapeKind.Arc:
+					g.DrawArc(pen ?? new XPen(XColors.Black), box, shape.StartAngle, shape.EndAngle - shape.StartAngle);
+					break;
+				case Shapes.ShapeKind.Line:
+					g.DrawLine(pen ?? new XPen(XColors.Black), shape.X1, shape.Y1, shape.X2, shape.Y2);
+					break;
+				case Shapes.ShapeKind.Polyline:
+				case Shapes.ShapeKind.Polygon:
+					if (shape.Points != null && shape.Points.Length > 1)
+					{
+						XPoint[] points = Array.ConvertAll(shape.Points, p => new XPoint(p.X, p.Y));
+						if (shape.Kind == Shapes.ShapeKind.Polygon)
+							g.DrawPolygon(pen, brush, points, XFillMode.Alternate);
+						else
+							g.DrawLines(pen ?? new XPen(XColors.Black), points);
+					}
+					break;
+				case Shapes.ShapeKind.Path:
+					XGraphicsPath path = new XGraphicsPath();
+					XPoint current = new XPoint();
+					foreach (KeyValuePair<char, float[]> step in shape.Steps)
+					{
+						float[] v = step.Value;
+						if (step.Key == 'M')
+						{
+							path.StartFigure();
+							current = new XPoint(v[0], v[1]);
+						}
+						else if (step.Key == 'L')
+						{
+							path.AddLine(current, new XPoint(v[0], v[1]));
+							current = new XPoint(v[0], v[1]);
+						}
+						else if (step.Key == 'C')
+						{
+							path.AddBezier(current, new XPoint(v[0], v[1]), new XPoint(v[2], v[3]), new XPoint(v[4], v[5]));
+							current = new XPoint(v[4], v[5]);
+						}
+						else
+							path.CloseFigure();
+					}
+					g.DrawPath(pen, brush, path);
+					break;
+				case Shapes.ShapeKind.Label:
+					if (!string.IsNullOrEmpty(shape.Text))
+					{
+						g.RotateAtTransform(-shape.Angle, new XPoint(shape.X, shape.Y));
+						Text.TextElement label = new Text.TextElement(shape.Text) { Style = new Text.Style(shape.Font, shape.Brush) };
+						DrawText(g, label, new XRect(shape.X, shape.Y, 400, 40), null);
+					}
+					break;
+			}
+			g.Restore(state);
+		}
+
+		private static XPen ToXPen(Infragistics.Documents.Reports.Graphics.Pen pen)
+		{
+			if (pen == null)
+				return new XPen(XColors.Black, 1);
+			XPen xpen = new XPen(ToXColor(pen.Color), pen.Width);
+			xpen.DashStyle = pen.DashStyle == DashStyle.Dash ? XDashStyle.Dash : pen.DashStyle == DashStyle.Dot ? XDashStyle.Dot
+				: pen.DashStyle == DashStyle.DashDot ? XDashStyle.DashDot : pen.DashStyle == DashStyle.DashDotDot ? XDashStyle.DashDotDot : XDashStyle.Solid;
+			return xpen;
 		}
 
 		private static void AddNodeStrips(Tree.NodeElement node, float x, float width, List<Strip> strips, XGraphics measure)
@@ -148,6 +502,8 @@ namespace Infragistics.Documents.Reports.Report
 			if (table.HeaderElement.Items.Count > 0)
 				rows.Add(table.HeaderElement);
 			rows.AddRange(table.Items);
+			if (table.FooterElement.Items.Count > 0)
+				rows.Add(table.FooterElement);
 			foreach (ReportElement row in rows)
 			{
 				ReportElement onlyCell = row.Items.Count == 1 ? row.Items[0] : null;
@@ -281,10 +637,20 @@ namespace Infragistics.Documents.Reports.Report
 				return 10;
 			if (item is SiteElement)
 			{
+				SiteElement site = (SiteElement)item;
 				float height = 0;
-				foreach (Text.TextElement siteText in item.Items)
-					height = Math.Max(height, siteText.Y + Measure(siteText, width, measure));
-				return height;
+				foreach (ReportElement siteItem in item.Items)
+				{
+					Text.TextElement siteText = siteItem as Text.TextElement;
+					ImageElement siteImage = siteItem as ImageElement;
+					if (siteText != null)
+						height = Math.Max(height, siteText.Y + MeasureWrapped(siteText, Fixed(siteText.Width, width), measure));
+					else if (siteImage != null && site.ImagePositions.ContainsKey(siteImage))
+						height = Math.Max(height, site.ImagePositions[siteImage].Y + Measure(siteImage, width, measure));
+				}
+				foreach (Shapes.Shape shape in site.ShapeList)
+					height = Math.Max(height, shape.Bottom);
+				return height + site.Paddings.Top + site.Paddings.Bottom;
 			}
 			return 0;
 		}
@@ -308,14 +674,15 @@ namespace Infragistics.Documents.Reports.Report
 			for (int i = 0; i < columnCount; i++)
 				if (!(i < grid.Columns.Count && grid.Columns[i].Width is FixedWidth))
 					columns[i] = Math.Max(0, gridWidth - used) / free;
-			int rowCount = grid.Items.Count;
+			List<ReportElement> gridRows = grid.WrittenRows;
+			int rowCount = gridRows.Count;
 			rows = new float[rowCount];
 			bool[,] taken = new bool[rowCount, columnCount];
 			List<KeyValuePair<Grid.GridCellElement, int[]>> placed = new List<KeyValuePair<Grid.GridCellElement, int[]>>();
 			for (int r = 0; r < rowCount; r++)
 			{
 				int c = 0;
-				foreach (Grid.GridCellElement cell in grid.Items[r].Items)
+				foreach (Grid.GridCellElement cell in gridRows[r].Items)
 				{
 					while (c < columnCount && taken[r, c])
 						c++;
@@ -332,7 +699,7 @@ namespace Infragistics.Documents.Reports.Report
 			}
 			for (int r = 0; r < rowCount; r++)
 			{
-				float? fixedHeight = Fixed(grid.Items[r].Height);
+				float? fixedHeight = Fixed(gridRows[r].Height);
 				if (fixedHeight != null)
 				{
 					rows[r] = fixedHeight.Value;
@@ -426,13 +793,38 @@ namespace Infragistics.Documents.Reports.Report
 				DrawImage(g, canvas.Bitmap, rect, null, Fixed(canvas.Width, 10), Fixed(canvas.Height) ?? 10);
 			else if (item is SiteElement)
 			{
-				foreach (Text.TextElement siteText in item.Items)
+				SiteElement site = (SiteElement)item;
+				DrawBox(g, site, rect);
+				XRect inner = new XRect(rect.X + site.Paddings.Left, rect.Y + site.Paddings.Top, Math.Max(0, rect.Width - site.Paddings.Left - site.Paddings.Right), Math.Max(0, rect.Height - site.Paddings.Top - site.Paddings.Bottom));
+				foreach (Shapes.Shape shape in site.ShapeList)
+					DrawShape(g, shape, inner);
+				foreach (ReportElement siteItem in item.Items)
 				{
-					XGraphicsState state = g.Save();
-					XPoint at = new XPoint(rect.X + siteText.X, rect.Y + siteText.Y);
-					g.RotateAtTransform(-siteText.Rotation, at);
-					DrawText(g, siteText, new XRect(at.X, at.Y, Fixed(siteText.Width, (float)rect.Width), Fixed(siteText.Height) ?? (float)rect.Height), null);
-					g.Restore(state);
+					Text.TextElement siteText = siteItem as Text.TextElement;
+					ImageElement siteImage = siteItem as ImageElement;
+					if (siteText != null)
+					{
+						XGraphicsState state = g.Save();
+						XPoint at = new XPoint(inner.X + siteText.X, inner.Y + siteText.Y);
+						g.RotateAtTransform(-siteText.Rotation, at);
+						float textWidth = Fixed(siteText.Width, (float)inner.Width);
+						if (siteText.Content.IndexOf('\n') < 0 && siteText.Width is FixedWidth)
+						{
+							XFont font = GetFont(siteText.Style, siteText.Content);
+							Text.TextElement wrapped = new Text.TextElement(string.Join("\n", WrapLines(siteText.Content, font, textWidth, measure))) { Style = siteText.Style, Alignment = siteText.RawAlignment };
+							DrawText(g, wrapped, new XRect(at.X, at.Y, textWidth, Fixed(siteText.Height) ?? MeasureWrapped(siteText, textWidth, measure)), null);
+						}
+						else
+							DrawText(g, siteText, new XRect(at.X, at.Y, textWidth, Fixed(siteText.Height) ?? (float)inner.Height), null);
+						g.Restore(state);
+					}
+					else if (siteImage != null && siteImage.Image.Native != null && site.ImagePositions.ContainsKey(siteImage))
+					{
+						System.Drawing.PointF at = site.ImagePositions[siteImage];
+						double imageWidth = Fixed(siteImage.Width, siteImage.Image.Native.Width * 72f / 96f);
+						double imageHeight = imageWidth * siteImage.Image.Native.Height / Math.Max(1, siteImage.Image.Native.Width);
+						DrawImage(g, siteImage.Image.Native, new XRect(inner.X + at.X, inner.Y + at.Y, imageWidth, imageHeight), null, imageWidth, imageHeight);
+					}
 				}
 			}
 		}
@@ -530,8 +922,8 @@ namespace Infragistics.Documents.Reports.Report
 				return;
 			XFont font = GetFont(text.Style, content);
 			XBrush brush = text.Style != null && text.Style.Brush != null ? ToXBrush(text.Style.Brush, rect) : XBrushes.Black;
-			Alignment horizontal = text.Alignment != null ? text.Alignment.Horizontal : cellAlignment != null ? cellAlignment.Horizontal : Alignment.Left;
-			Alignment vertical = text.Alignment != null ? text.Alignment.Vertical : cellAlignment != null ? cellAlignment.Vertical : Alignment.Top;
+			Alignment horizontal = text.RawAlignment != null ? text.RawAlignment.Horizontal : cellAlignment != null ? cellAlignment.Horizontal : Alignment.Left;
+			Alignment vertical = text.RawAlignment != null ? text.RawAlignment.Vertical : cellAlignment != null ? cellAlignment.Vertical : Alignment.Top;
 			string[] lines = content.Replace("\r", string.Empty).Split('\n');
 			double lineHeight = font.GetHeight();
 			double blockHeight = lineHeight * lines.Length;

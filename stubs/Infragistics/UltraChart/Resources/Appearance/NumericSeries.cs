@@ -4,49 +4,15 @@ using Infragistics.UltraChart.Resources;
 
 namespace Infragistics.UltraChart.Resources.Appearance
 {
-	public class NumericSeries : SeriesBase
+	public class NumericSeries : PointSeries<NumericDataPointCollection, NumericSeriesDataAppearance>
 	{
-		private readonly NumericDataPointCollection points;
-		private readonly NumericSeriesDataAppearance data;
-
 		public NumericSeries() : this(null)
 		{
 		}
 
-		public NumericSeries(IChartComponent chartComponent) : base(chartComponent)
+		public NumericSeries(IChartComponent chartComponent)
+			: base(chartComponent, new NumericDataPointCollection(chartComponent), new NumericSeriesDataAppearance(chartComponent))
 		{
-			this.points = new NumericDataPointCollection(chartComponent);
-			this.data = new NumericSeriesDataAppearance(chartComponent);
-		}
-
-		public NumericDataPointCollection Points
-		{
-			get { return this.points; }
-		}
-
-		public NumericSeriesDataAppearance Data
-		{
-			get { return this.data; }
-		}
-
-		public override IProvideDataPoints ProvidePoints()
-		{
-			return this.points;
-		}
-
-		protected override SeriesDataAppearance GetDataAppearance()
-		{
-			return this.data;
-		}
-
-		protected override ISeries OnClone()
-		{
-			NumericSeries clone = new NumericSeries(this.ChartComponent);
-			clone.Key = this.Key;
-			clone.Label = this.Label;
-			foreach (NumericDataPoint point in this.points)
-				clone.points.Add((NumericDataPoint)point.Clone());
-			return clone;
 		}
 	}
 }

@@ -5,5 +5,8 @@ namespace Infragistics.UltraChart.Resources.Appearance
 	{
 		public string Text { get; set; }
 		public bool Visible { get; set; } = true;
+		public System.Drawing.StringAlignment HorizontalAlign { get; set; }
+		public System.Drawing.Font Font { get; set; }
+		public System.Drawing.Color FontColor { get; set; }
 	}
 }

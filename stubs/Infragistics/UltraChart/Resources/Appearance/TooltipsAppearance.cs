@@ -10,5 +10,6 @@ namespace Infragistics.UltraChart.Resources.Appearance
 		public Color HighlightFillColor { get; set; }
 		public Color HighlightOutlineColor { get; set; }
 		public bool UseControl { get; set; }
+		public Infragistics.UltraChart.Shared.Styles.TooltipDisplay Display { get; set; }
 	}
 }

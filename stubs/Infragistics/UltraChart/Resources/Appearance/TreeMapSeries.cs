@@ -4,49 +4,15 @@ using Infragistics.UltraChart.Resources;
 
 namespace Infragistics.UltraChart.Resources.Appearance
 {
-	public class TreeMapSeries : SeriesBase
+	public class TreeMapSeries : PointSeries<TreeMapDataPointCollection, TreeMapSeriesDataAppearance>
 	{
-		private readonly TreeMapDataPointCollection points;
-		private readonly TreeMapSeriesDataAppearance data;
-
 		public TreeMapSeries() : this(null)
 		{
 		}
 
-		public TreeMapSeries(IChartComponent chartComponent) : base(chartComponent)
+		public TreeMapSeries(IChartComponent chartComponent)
+			: base(chartComponent, new TreeMapDataPointCollection(chartComponent), new TreeMapSeriesDataAppearance(chartComponent))
 		{
-			this.points = new TreeMapDataPointCollection(chartComponent);
-			this.data = new TreeMapSeriesDataAppearance(chartComponent);
-		}
-
-		public TreeMapDataPointCollection Points
-		{
-			get { return this.points; }
-		}
-
-		public TreeMapSeriesDataAppearance Data
-		{
-			get { return this.data; }
-		}
-
-		public override IProvideDataPoints ProvidePoints()
-		{
-			return this.points;
-		}
-
-		protected override SeriesDataAppearance GetDataAppearance()
-		{
-			return this.data;
-		}
-
-		protected override ISeries OnClone()
-		{
-			TreeMapSeries clone = new TreeMapSeries(this.ChartComponent);
-			clone.Key = this.Key;
-			clone.Label = this.Label;
-			foreach (TreeMapDataPoint point in this.points)
-				clone.points.Add((TreeMapDataPoint)point.Clone());
-			return clone;
 		}
 	}
 }

@@ -4,49 +4,15 @@ using Infragistics.UltraChart.Resources;
 
 namespace Infragistics.UltraChart.Resources.Appearance
 {
-	public class XYZSeries : SeriesBase
+	public class XYZSeries : PointSeries<XYZDataPointCollection, XYZSeriesDataAppearance>
 	{
-		private readonly XYZDataPointCollection points;
-		private readonly XYZSeriesDataAppearance data;
-
 		public XYZSeries() : this(null)
 		{
 		}
 
-		public XYZSeries(IChartComponent chartComponent) : base(chartComponent)
+		public XYZSeries(IChartComponent chartComponent)
+			: base(chartComponent, new XYZDataPointCollection(chartComponent), new XYZSeriesDataAppearance(chartComponent))
 		{
-			this.points = new XYZDataPointCollection(chartComponent);
-			this.data = new XYZSeriesDataAppearance(chartComponent);
-		}
-
-		public XYZDataPointCollection Points
-		{
-			get { return this.points; }
-		}
-
-		public XYZSeriesDataAppearance Data
-		{
-			get { return this.data; }
-		}
-
-		public override IProvideDataPoints ProvidePoints()
-		{
-			return this.points;
-		}
-
-		protected override SeriesDataAppearance GetDataAppearance()
-		{
-			return this.data;
-		}
-
-		protected override ISeries OnClone()
-		{
-			XYZSeries clone = new XYZSeries(this.ChartComponent);
-			clone.Key = this.Key;
-			clone.Label = this.Label;
-			foreach (XYZDataPoint point in this.points)
-				clone.points.Add((XYZDataPoint)point.Clone());
-			return clone;
 		}
 	}
 }

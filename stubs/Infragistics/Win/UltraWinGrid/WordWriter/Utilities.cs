@@ -76,29 +76,16 @@ namespace Infragistics.Win.UltraWinGrid.WordWriter
 			return new Padding(points, points, points, points);
 		}
 
-		/// <summary>The image fitted into the size (keeping its aspect when asked); with onlyIfNecessary a smaller image keeps its size.</summary>
+		/// <summary>The image fitted into the size, as the document exporter fits it.</summary>
 		public static Image GetScaledImage(Image image, Size size, bool maintainAspectRatio, bool onlyIfNecessary)
 		{
-			if (image == null || size.Width <= 0 || size.Height <= 0)
-				return image;
-			if (onlyIfNecessary && image.Width <= size.Width && image.Height <= size.Height)
-				return image;
-			float scaleX = (float)size.Width / image.Width, scaleY = (float)size.Height / image.Height;
-			if (maintainAspectRatio)
-				scaleX = scaleY = Math.Min(scaleX, scaleY);
-			int width = Math.Max(1, (int)(image.Width * scaleX)), height = Math.Max(1, (int)(image.Height * scaleY));
-			if (width == image.Width && height == image.Height)
-				return image;
-			return new Bitmap(image, width, height);
+			return DocumentExport.Utilities.GetScaledImage(image, size, maintainAspectRatio, onlyIfNecessary);
 		}
 
-		/// <summary>The column's width for a column header, the band's width for a band header, by the header's height.</summary>
+		/// <summary>The header's size, as the document exporter measures it.</summary>
 		public static Size GetHeaderSize(HeaderBase header)
 		{
-			ColumnHeader columnHeader = header as ColumnHeader;
-			int width = columnHeader != null && columnHeader.Column != null ? columnHeader.Column.Width
-				: header.Band != null ? header.Band.GetExtent(BandOrigin.RowSelector) : 0;
-			return new Size(width, header.Height);
+			return DocumentExport.Utilities.GetHeaderSize(header);
 		}
 	}
 }

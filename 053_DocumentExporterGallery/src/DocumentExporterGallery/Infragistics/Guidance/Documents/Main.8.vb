@@ -15,7 +15,6 @@ Namespace DocumentExporterGallery.Infragistics.Guidance.Documents
 	Partial Public Class Main
 		Inherits Form
 
-		Private Const AUTHOR As String = "Sample Software, Inc."
 
 		Private Sub Table_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Table.Click
 			SetupReportInfo(My.Resources.Resources.Table_Title)

@@ -5,6 +5,7 @@ namespace Infragistics.Win.UltraWinGrid.DocumentExport
     using System.Collections.Generic;
 	using System.Drawing;
 	using System.ComponentModel;
+	using IContainer = System.ComponentModel.IContainer;
 	using System.Windows.Forms;
     using System.Windows.Forms.Design;
     using System.Text;

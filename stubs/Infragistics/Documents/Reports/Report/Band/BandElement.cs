@@ -10,6 +10,23 @@ namespace Infragistics.Documents.Reports.Report.Band
 			get { return this.header; }
 		}
 
+		private readonly BandHeaderElement footer = new BandHeaderElement(), divider = new BandHeaderElement();
+
+		public IBandHeader Footer
+		{
+			get { return this.footer; }
+		}
+
+		internal BandHeaderElement FooterElement
+		{
+			get { return this.footer; }
+		}
+
+		public IBandHeader Divider
+		{
+			get { return this.divider; }
+		}
+
 		internal BandHeaderElement HeaderElement
 		{
 			get { return this.header; }

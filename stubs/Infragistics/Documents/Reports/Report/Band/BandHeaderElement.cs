@@ -4,5 +4,7 @@ namespace Infragistics.Documents.Reports.Report.Band
 	internal class BandHeaderElement : ReportElement, IBandHeader
 	{
 		public bool Repeat { get; set; }
+
+		public bool Inner { get; set; }
 	}
 }

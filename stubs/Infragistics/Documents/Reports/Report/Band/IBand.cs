@@ -4,6 +4,11 @@ namespace Infragistics.Documents.Reports.Report.Band
 	public interface IBand
 	{
 		IBandHeader Header { get; }
+		IBandHeader Footer { get; }
+		IBandHeader Divider { get; }
+		Margins Margins { get; set; }
+		Paddings Paddings { get; set; }
+		Text.IText AddText();
 		Width Width { get; set; }
 		Background Background { get; set; }
 		Borders Borders { get; set; }

@@ -5,6 +5,12 @@ namespace Infragistics.Documents.Reports.Report.Band
 	{
 		/// <summary>Shown again at the top of each page.</summary>
 		bool Repeat { get; set; }
+		bool Inner { get; set; }
+		Height Height { get; set; }
+		Background Background { get; set; }
+		Borders Borders { get; set; }
+		Paddings Paddings { get; set; }
+		Text.IText AddText();
 
 		Tree.ITree AddTree();
 	}

@@ -5,7 +5,13 @@ namespace Infragistics.Documents.Reports.Report.Grid
 	{
 		public int ColSpan { get; set; } = 1;
 		public int RowSpan { get; set; } = 1;
-		public ContentAlignment Alignment { get; set; }
+		private ContentAlignment alignment;
+
+		public ContentAlignment Alignment
+		{
+			get { return this.alignment ?? (this.alignment = new ContentAlignment()); }
+			set { this.alignment = value; }
+		}
 
 		IGridRow IGridCell.Parent
 		{

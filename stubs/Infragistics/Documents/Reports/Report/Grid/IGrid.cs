@@ -8,6 +8,11 @@ namespace Infragistics.Documents.Reports.Report.Grid
 		Background Background { get; set; }
 		Borders Borders { get; set; }
 
+		Margins Margins { get; set; }
+		IGridHeader Header { get; }
+		IGridFooter Footer { get; }
+		IGridDivider Divider { get; }
+		void ApplyPattern(GridPattern pattern);
 		IGridColumn AddColumn();
 		IGridRow AddRow();
 	}

@@ -10,6 +10,8 @@ namespace Infragistics.Documents.Reports.Report.Grid
 		Background Background { get; set; }
 		Borders Borders { get; set; }
 		ContentAlignment Alignment { get; set; }
+		Margins Margins { get; set; }
+		Paddings Paddings { get; set; }
 
 		Text.IText AddText();
 		IGrid AddGrid();

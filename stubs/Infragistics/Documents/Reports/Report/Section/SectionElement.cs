@@ -23,6 +23,62 @@ namespace Infragistics.Documents.Reports.Report.Section
 			get { return this.pageMargins; }
 		}
 
+		public PageNumbering PageNumbering { get; set; }
+
+		public Paddings PagePaddings { get; set; }
+
+		/// <summary>Headers, footers, stationery and decorations drawn on each page.</summary>
+		internal readonly System.Collections.Generic.List<PageArea> PageAreas = new System.Collections.Generic.List<PageArea>();
+
+		private PageArea AddPageArea(PageAreaKind kind)
+		{
+			PageArea area = new PageArea(kind);
+			this.PageAreas.Add(area);
+			return area;
+		}
+
+		public ISectionHeader AddHeader()
+		{
+			return this.AddPageArea(PageAreaKind.Header);
+		}
+
+		public ISectionFooter AddFooter()
+		{
+			return this.AddPageArea(PageAreaKind.Footer);
+		}
+
+		public IStationery AddStationery()
+		{
+			return this.AddPageArea(PageAreaKind.Stationery);
+		}
+
+		public IDecoration AddDecoration()
+		{
+			return this.AddPageArea(PageAreaKind.Decoration);
+		}
+
+		/// <summary>A page of its own at this point of the section.</summary>
+		public ISectionPage AddPage(float width, float height)
+		{
+			PageArea page = new PageArea(PageAreaKind.Page) { Width = width, Height = height };
+			this.Add(new PageAreaElement(page));
+			return page;
+		}
+
+		public TOC.ITOC AddTOC()
+		{
+			return this.Add(new ListingElement(false)).Listing;
+		}
+
+		public Index.IIndex AddIndex()
+		{
+			return this.Add(new ListingElement(true)).Listing;
+		}
+
+		public Borders PageBorders { get; set; }
+
+		public PageOrientation PageOrientation { get; set; }
+
 		public Band.IBand AddBand()
 		{
 			return this.Add(new Band.BandElement());

@@ -4,6 +4,10 @@ namespace Infragistics.Documents.Reports.Report.Table
 	public interface ITable
 	{
 		ITableHeader Header { get; }
+		ITableFooter Footer { get; }
+		ITableDivider Divider { get; }
+		Margins Margins { get; set; }
+		void ApplyPattern(TablePattern pattern);
 		Width Width { get; set; }
 		Height Height { get; set; }
 		/// <summary>Kept on one page.</summary>

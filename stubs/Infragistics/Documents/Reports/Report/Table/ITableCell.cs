@@ -8,6 +8,8 @@ namespace Infragistics.Documents.Reports.Report.Table
 		Background Background { get; set; }
 		Borders Borders { get; set; }
 		ContentAlignment Alignment { get; set; }
+		Margins Margins { get; set; }
+		Paddings Paddings { get; set; }
 
 		ITable AddTable();
 		Grid.IGrid AddGrid();

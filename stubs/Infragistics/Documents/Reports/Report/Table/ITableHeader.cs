@@ -5,6 +5,7 @@ namespace Infragistics.Documents.Reports.Report.Table
 	{
 		/// <summary>Shown again where the table goes on to a new page.</summary>
 		bool Repeat { get; set; }
+		Height Height { get; set; }
 
 		ITableCell AddCell();
 	}

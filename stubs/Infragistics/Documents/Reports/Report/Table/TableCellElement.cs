@@ -3,6 +3,12 @@ namespace Infragistics.Documents.Reports.Report.Table
 {
 	internal class TableCellElement : ReportElement, ITableCell
 	{
-		public ContentAlignment Alignment { get; set; }
+		private ContentAlignment alignment;
+
+		public ContentAlignment Alignment
+		{
+			get { return this.alignment ?? (this.alignment = new ContentAlignment()); }
+			set { this.alignment = value; }
+		}
 	}
 }

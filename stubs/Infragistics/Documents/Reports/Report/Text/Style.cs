@@ -14,6 +14,8 @@ namespace Infragistics.Documents.Reports.Report.Text
 		public Font Font { get; private set; }
 		public Brush Brush { get; private set; }
 
+		public FontVariant FontVariant { get; set; }
+
 		/// <summary>Marks the style as shared; the stand-in keeps it as it is.</summary>
 		public void Seal()
 		{

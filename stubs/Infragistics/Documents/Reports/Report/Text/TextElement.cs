@@ -8,7 +8,36 @@ namespace Infragistics.Documents.Reports.Report.Text
 		private readonly StringBuilder content = new StringBuilder();
 
 		public Style Style { get; set; }
-		public TextAlignment Alignment { get; set; }
+		public TextElement()
+		{
+		}
+
+		internal TextElement(string content)
+		{
+			this.content.Append(content);
+		}
+
+		private TextAlignment alignment;
+
+		/// <summary>The alignment set (null: the cell's).</summary>
+		internal TextAlignment RawAlignment
+		{
+			get { return this.alignment; }
+		}
+
+		public TextAlignment Alignment
+		{
+			get { return this.alignment ?? (this.alignment = new TextAlignment()); }
+			set { this.alignment = value; }
+		}
+
+		public float Interval { get; set; }
+		public Indents Indents { get; set; } = new Indents();
+		public FirstLetter FirstLetter { get; set; }
+		public TextHeading Heading { get; set; }
+
+		/// <summary>Images added inline (kept; the text is written).</summary>
+		internal readonly System.Collections.Generic.List<Infragistics.Documents.Reports.Graphics.Image> Images = new System.Collections.Generic.List<Infragistics.Documents.Reports.Graphics.Image>();
 		internal float X { get; set; }
 		internal float Y { get; set; }
 		internal int Rotation { get; set; }
@@ -21,6 +50,86 @@ namespace Infragistics.Documents.Reports.Report.Text
 		public void AddContent(string text)
 		{
 			this.content.Append(text);
+		}
+
+		public void AddContent(string text, Hyperlink hyperlink)
+		{
+			this.content.Append(text);
+		}
+
+		public void AddContent(string text, Style style)
+		{
+			this.content.Append(text);
+		}
+
+		public void AddContent(string text, Style style, Hyperlink hyperlink)
+		{
+			this.content.Append(text);
+		}
+
+		public void AddContent(char ch, Style style)
+		{
+			this.content.Append(ch);
+		}
+
+		public void AddContent(char ch, Style style, Hyperlink hyperlink)
+		{
+			this.content.Append(ch);
+		}
+
+		public void AddContent(Infragistics.Documents.Reports.Graphics.Image image, Infragistics.Documents.Reports.Graphics.Size size)
+		{
+			this.Images.Add(image);
+		}
+
+		public void AddContent(Infragistics.Documents.Reports.Graphics.Image image, Infragistics.Documents.Reports.Graphics.Size size, ImageAlignment alignment, Hyperlink hyperlink)
+		{
+			this.Images.Add(image);
+		}
+
+		public void AddContent(Infragistics.Documents.Reports.Graphics.Image image, Infragistics.Documents.Reports.Graphics.Size size, Indents indents, ImageAlignment alignment)
+		{
+			this.Images.Add(image);
+		}
+
+		/// <summary>Content with markup; the stand-in writes it as it is.</summary>
+		public void AddRichContent(string content)
+		{
+			this.content.Append(content);
+		}
+
+		public void AddLineBreak()
+		{
+			this.content.Append('\n');
+		}
+
+		/// <summary>The page number; the stand-in writes "#".</summary>
+		public void AddPageNumber()
+		{
+			this.content.Append('#');
+		}
+
+		public void AddPageNumber(PageNumberFormat format)
+		{
+			this.AddPageNumber();
+		}
+
+		public void AddTarget(string name)
+		{
+		}
+
+		public void AddTarget(string name, string text)
+		{
+			this.content.Append(text);
+			this.Targets.Add(text);
+		}
+
+		/// <summary>The texts of the targets added (an index lists them).</summary>
+		internal readonly System.Collections.Generic.List<string> Targets = new System.Collections.Generic.List<string>();
+
+		public void ApplyPattern(TextPattern pattern)
+		{
+			pattern.Apply(this);
 		}
 	}
 }

@@ -4,6 +4,10 @@ namespace Infragistics.Documents.Reports.Report.Tree
 	public interface INodeCaption
 	{
 		Paddings Paddings { get; set; }
+		Width Width { get; set; }
+		Background Background { get; set; }
+		Borders Borders { get; set; }
+		Text.IText AddText();
 
 		Table.ITable AddTable();
 	}

@@ -4,5 +4,6 @@ namespace Infragistics.Documents.Reports.Report.Tree
 	public interface ITree
 	{
 		INode Root { get; }
+		void ApplyPattern(TreePattern pattern);
 	}
 }

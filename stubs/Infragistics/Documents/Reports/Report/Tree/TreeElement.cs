@@ -10,6 +10,16 @@ namespace Infragistics.Documents.Reports.Report.Tree
 			get { return this.root; }
 		}
 
+		public void ApplyPattern(TreePattern pattern)
+		{
+			this.root.Indent = pattern.Node.Indent;
+			this.root.Interval = pattern.Node.Interval;
+			this.root.Lines = pattern.Node.Lines;
+			this.root.Background = pattern.Node.Caption.Background;
+			this.root.Borders = pattern.Node.Caption.Borders;
+			this.root.Paddings = pattern.Node.Caption.Paddings;
+		}
+
 		internal NodeElement RootElement
 		{
 			get { return this.root; }

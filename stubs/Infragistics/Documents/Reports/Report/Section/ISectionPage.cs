@@ -1,0 +1,11 @@
+// Stand-in for the vendor control library (not its code): a page of its own in a section.
+namespace Infragistics.Documents.Reports.Report.Section
+{
+	public interface ISectionPage
+	{
+		bool Blank { get; set; }
+		Infragistics.Documents.Reports.Report.Text.IText AddText(float x, float y);
+		Infragistics.Documents.Reports.Report.Text.IText AddText(float x, float y, int rotation);
+		IImage AddImage(Infragistics.Documents.Reports.Graphics.Image image, float x, float y);
+	}
+}

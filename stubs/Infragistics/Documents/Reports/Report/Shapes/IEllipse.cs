@@ -1,0 +1,14 @@
+// Stand-in for the vendor control library (not its code): an ellipse on a site.
+namespace Infragistics.Documents.Reports.Report.Shapes
+{
+	public interface IEllipse
+	{
+		Infragistics.Documents.Reports.Graphics.Pen Pen { get; set; }
+		Infragistics.Documents.Reports.Graphics.Brush Brush { get; set; }
+		float X { get; set; }
+		float Y { get; set; }
+		float Width { get; set; }
+		float Height { get; set; }
+		float Angle { get; set; }
+	}
+}

@@ -1,0 +1,20 @@
+// Stand-in for the vendor's WPF control library (not its code): the marker a series draws at each point.
+namespace Infragistics.Controls.Charts
+{
+    public enum MarkerType
+    {
+        Unset,
+        None,
+        Automatic,
+        Circle,
+        Triangle,
+        Pyramid,
+        Square,
+        Diamond,
+        Pentagon,
+        Hexagon,
+        Tetragram,
+        Pentagram,
+        Hexagram
+    }
+}

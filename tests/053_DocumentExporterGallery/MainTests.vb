@@ -1,0 +1,292 @@
+Imports System.IO
+Imports System.Linq
+Imports System.Reflection
+Imports DocumentExporterGallery.Infragistics.Guidance.Documents
+Imports PdfSharp.Pdf
+Imports PdfSharp.Pdf.Content
+Imports PdfSharp.Pdf.Content.Objects
+Imports PdfSharp.Pdf.IO
+Imports Xunit
+Imports Res = My.Resources.Resources
+
+Public Class MainTests
+    Implements IClassFixture(Of GalleryFixture)
+
+    Private ReadOnly _fixture As GalleryFixture
+
+    Public Sub New(ByVal fixture As GalleryFixture)
+        _fixture = fixture
+    End Sub
+
+    ''' <summary>
+    ''' Shows the form, calls the button's handler and returns the document it published. The
+    ''' handler then opens the document with the shell; with no viewer here that fails after the
+    ''' file is written.
+    ''' </summary>
+    Private Function Press(ByVal handler As String) As String
+        Dim form As New Main()
+        Dim file As String = Path.Combine(_fixture.WorkingFolder, form.ReportFileName)
+        If System.IO.File.Exists(file) Then System.IO.File.Delete(file)
+        Try
+            form.Show()
+            Try
+                GetType(Main).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {form, EventArgs.Empty})
+            Catch ex As TargetInvocationException When TypeOf ex.InnerException Is System.ComponentModel.Win32Exception
+            End Try
+        Finally
+            form.Close()
+        End Try
+        Assert.True(System.IO.File.Exists(file), handler & " wrote no document")
+        Return file
+    End Function
+
+    ''' <summary>Runs the action, closing (cancelling) each modal dialog it shows; returns the dialogs' texts.</summary>
+    Private Shared Function CloseDialogsWhile(ByVal action As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim closer As New System.Windows.Forms.Timer() With {.Interval = 100}
+        AddHandler closer.Tick, Sub(s, e)
+                                    For Each open As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().Where(Function(f) f.Modal).ToList()
+                                        texts.Add(open.Text & " " & String.Join(" ", open.Controls.Cast(Of System.Windows.Forms.Control)().Select(Function(c) c.Text)))
+                                        open.DialogResult = System.Windows.Forms.DialogResult.Cancel
+                                        open.Close()
+                                    Next
+                                End Sub
+        closer.Start()
+        Try
+            action()
+        Finally
+            closer.Dispose()
+        End Try
+        Return texts
+    End Function
+
+    ''' <summary>The texts written on the document's pages, in order.</summary>
+    Private Shared Function Texts(ByVal file As String) As String
+        Dim result As New System.Text.StringBuilder()
+        Using document As PdfDocument = PdfReader.Open(file, PdfDocumentOpenMode.Import)
+            For Each page As PdfPage In document.Pages
+                Collect(ContentReader.ReadContent(page), result)
+            Next
+        End Using
+        Return result.ToString()
+    End Function
+
+    Private Shared Sub Collect(ByVal content As CObject, ByVal result As System.Text.StringBuilder)
+        If TypeOf content Is CString Then result.AppendLine(DirectCast(content, CString).Value)
+        If TypeOf content Is CSequence Then
+            For Each item As CObject In DirectCast(content, CSequence)
+                Collect(item, result)
+            Next
+        End If
+        If TypeOf content Is COperator Then
+            For Each operand As CObject In DirectCast(content, COperator).Operands
+                Collect(operand, result)
+            Next
+        End If
+    End Sub
+
+    Private Function PageCount(ByVal file As String) As Integer
+        Using document As PdfDocument = PdfReader.Open(file, PdfDocumentOpenMode.Import)
+            Return document.PageCount
+        End Using
+    End Function
+
+    Private Sub AssertWrites(ByVal handler As String, ByVal ParamArray expected As String())
+        Dim written As String = Texts(Press(handler))
+        For Each text As String In expected
+            Assert.Contains(text, written)
+        Next
+    End Sub
+
+    ''' <summary>For jobs whose content is drawn (not text): the document is written with the job's title.</summary>
+    Private Sub AssertTitle(ByVal handler As String, ByVal title As String)
+        Using document As PdfDocument = PdfReader.Open(Press(handler), PdfDocumentOpenMode.Import)
+            Assert.Equal(title, document.Info.Title)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Attachments()
+        AssertWrites("Attachments_Click", Res.Attachments_Content)
+    End Sub
+    <Fact>
+    Public Sub Bands()
+        AssertWrites("Bands_Click", Res.Bands_Band, Res.Bands_BandHeader, Res.Bands_BandFooter)
+    End Sub
+    <Fact>
+    Public Sub Condition()
+        AssertWrites("Condition_Click", Res.Condition_DoesFit)
+    End Sub
+    <Fact>
+    Public Sub Flow()
+        AssertWrites("Flow_Click", Res.Flow_ByColumns, Res.Flow_ByRows)
+    End Sub
+    <Fact>
+    Public Sub FontEmbedding()
+        AssertWrites("FontEmbedding_Click", Res.FontEmbedding_ContentHeader)
+    End Sub
+    <Fact>
+    Public Sub Grid()
+        AssertWrites("Grid_Click", Res.Grid_Grid, Res.Grid_GridHeader)
+    End Sub
+    <Fact>
+    Public Sub Grouping()
+        AssertWrites("Grouping_Click", Res.Grouping_Vertical, Res.Grouping_Horizontal)
+    End Sub
+    <Fact>
+    Public Sub Hyperlinks()
+        AssertWrites("Hyperlinks_Click", Res.Hyperlinks_Hyperlinks, Res.Hyperlinks_NextLink)
+    End Sub
+    <Fact>
+    Public Sub Images()
+        AssertWrites("Images_Click", Res.Shared_Image)
+    End Sub
+    <Fact>
+    Public Sub Invoice()
+        AssertWrites("Invoice_Click", Res.Invoice_CompanyName, Res.Invoice_Total)
+    End Sub
+    <Fact>
+    Public Sub LightweightElements()
+        AssertWrites("LightweightElements_Click", Res.LightweightElements_QuickList, Res.LightweightElements_ListItem & " 3")
+    End Sub
+    <Fact>
+    Public Sub List()
+        AssertWrites("List_Click", Res.List_List, Res.Shared_SublistItem)
+    End Sub
+    <Fact>
+    Public Sub LocalFonts()
+        AssertTitle("LocalFonts_Click", Res.LocalFonts_Title)
+    End Sub
+    <Fact>
+    Public Sub MetafileImage()
+        AssertWrites("MetafileImage_Click", Res.MetafileImage_Metafile)
+    End Sub
+    <Fact>
+    Public Sub Patterns()
+        AssertWrites("Patterns_Click", Res.Pattern_TextPattern, Res.Pattern_TreePattern)
+    End Sub
+    <Fact>
+    Public Sub RichContent()
+        AssertTitle("RichContent_Click", Res.RichContent_Title)
+    End Sub
+    <Fact>
+    Public Sub Rotator()
+        AssertWrites("Rotator_Click", Res.Rotator_RotatedText)
+    End Sub
+    <Fact>
+    Public Sub RuledLine()
+        AssertWrites("RuledLine_Click", Res.RuledLine_Description)
+    End Sub
+    <Fact>
+    Public Sub Segments()
+        AssertWrites("Segments_Click", Res.Segments_SegmentHeader & " 1", Res.Segments_SegmentFooter)
+    End Sub
+    <Fact>
+    Public Sub Shapes()
+        AssertWrites("Shapes_Click", Res.Shapes_Shapes, Res.Shapes_Polygon)
+    End Sub
+    <Fact>
+    Public Sub Site()
+        AssertWrites("Site_Click", Res.Site_Site)
+    End Sub
+    <Fact>
+    Public Sub Table()
+        AssertWrites("Table_Click", Res.Table_TableHeader, Res.Table_TableFooter)
+    End Sub
+    <Fact>
+    Public Sub Text()
+        AssertWrites("TextButton_Click", Res.Text_LeftAligned, Res.Text_Justified)
+    End Sub
+    <Fact>
+    Public Sub Tree()
+        AssertWrites("Tree_Click", Res.Tree_Root)
+    End Sub
+    <Fact>
+    Public Sub Canvas()
+        AssertTitle("Canvas_Click", Res.Canvas_Title)
+    End Sub
+
+    <Fact>
+    Public Sub LoadXmlAddsTheFileTexts()
+        AssertWrites("LoadXML_Click", "A report read from an XML file.")
+    End Sub
+
+    <Fact>
+    Public Sub CallbackNumbersTheLoadedTexts()
+        AssertWrites("Callback_Click", "First text of the report file. (1)", "Third text of the report file. (3)")
+    End Sub
+
+    <Fact>
+    Public Sub ContainerLoadsTheFile()
+        AssertWrites("ContainerReport_Click", "This text was loaded into a container from a report file.")
+    End Sub
+
+    <Fact>
+    Public Sub ConvertersReadHtmlRtfAndText()
+        AssertWrites("Converters_Click", "A larger blue font.", "A centred red paragraph.", "Each line becomes a text of the report.")
+    End Sub
+
+    <Fact>
+    Public Sub FileBufferWritesEachImage()
+        AssertWrites("FileBuffer_Click", Res.Shared_Image & "1", Res.Shared_Image & "24")
+    End Sub
+
+    <Fact>
+    Public Sub SectionsWritesContentsHeaderAndPageNumbers()
+        AssertWrites("Sections_Click", Res.Sections_TableOfContents, Res.Sections_Header, "Page 2 of ")
+    End Sub
+
+    <Fact>
+    Public Sub CustomPropertiesGoIntoTheDocumentInformation()
+        Using document As PdfDocument = PdfReader.Open(Press("CustomProperties_Click"), PdfDocumentOpenMode.Import)
+            Assert.Equal("John", document.Info.Elements.GetString("/Name"))
+            Assert.Equal(Res.CustomProperties_Title, document.Info.Title)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ViewerPreferencesHideTheViewerBars()
+        Using document As PdfDocument = PdfReader.Open(Press("ViewerPreferences_Click"), PdfDocumentOpenMode.Import)
+            Dim preferences = document.Internals.Catalog.Elements.GetDictionary("/ViewerPreferences")
+            Assert.True(preferences.Elements.GetBoolean("/HideMenubar"))
+            Assert.True(preferences.Elements.GetBoolean("/HideToolbar"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintingPublishesBothSectionsBeforeAskingForAPrinter()
+        Dim file As String = Nothing
+        Dim shown As List(Of String) = CloseDialogsWhile(Sub() file = Press("Printing_Click"))
+        Assert.Single(shown)
+        Using document As PdfDocument = PdfReader.Open(file, PdfDocumentOpenMode.Import)
+            Assert.Equal(2, document.PageCount)
+            Assert.True(document.Pages(0).Width.Point < document.Pages(0).Height.Point)
+            Assert.True(document.Pages(1).Width.Point > document.Pages(1).Height.Point)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SignatureWithoutTheCertificateOnlyTellsSo()
+        Dim form As New Main()
+        Dim file As String = Path.Combine(_fixture.WorkingFolder, form.ReportFileName)
+        If System.IO.File.Exists(file) Then System.IO.File.Delete(file)
+        Try
+            form.Show()
+            Dim shown As List(Of String) = CloseDialogsWhile(Sub() GetType(Main).GetMethod("Signature_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, New Object() {form, EventArgs.Empty}))
+            Assert.StartsWith(Res.Signature_ErrorTitle, Assert.Single(shown))
+            Assert.False(System.IO.File.Exists(file))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ThumbnailsSavesAPictureOfEachPage()
+        Dim file As String = Press("Thumbnails_Click")
+        Assert.Equal(3, PageCount(file))
+        For page As Integer = 1 To 3
+            Assert.True(System.IO.File.Exists(Path.Combine(_fixture.WorkingFolder, "image" & page & ".png")))
+            Assert.True(System.IO.File.Exists(Path.Combine(_fixture.WorkingFolder, "image" & page & ".emf")))
+        Next
+    End Sub
+End Class
