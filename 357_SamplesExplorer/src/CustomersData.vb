@@ -93,7 +93,7 @@ Namespace SamplesExplorer
             ' the empty set is that table with no rows (no customer is in India).
             Dim dataFile As String = System.Configuration.ConfigurationManager.AppSettings("NWindDataFile")
             If Not String.IsNullOrEmpty(dataFile) Then
-                dsWithCustomerRecords.ReadXml(System.IO.Path.Combine(System.IO.Path.GetDirectoryName(New Uri(GetType(CustomersData).Assembly.CodeBase).LocalPath), dataFile))
+                dsWithCustomerRecords.ReadXml(DataHelper.DataFilePath(dataFile))
                 dsWithEmptyRecords.Tables.Add(dsWithCustomerRecords.Tables("Customers").Clone())
                 Return
             End If

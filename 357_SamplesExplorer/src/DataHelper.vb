@@ -19,8 +19,13 @@ Public Class DataHelper
     Public Function GetTable(ByVal tableName As String) As DataTable
         Dim dataFile As String = System.Configuration.ConfigurationManager.AppSettings("NWindProductsDataFile")
         Dim ds As New DataSet
-        ds.ReadXml(Path.Combine(Path.GetDirectoryName(New Uri(GetType(DataHelper).Assembly.CodeBase).LocalPath), dataFile))
+        ds.ReadXml(DataFilePath(dataFile))
         Return ds.Tables(tableName).Copy()
+    End Function
+
+    ''' <summary>The full path of a data file shipped beside the exe (the settings name these files).</summary>
+    Public Shared Function DataFilePath(ByVal dataFile As String) As String
+        Return Path.Combine(Path.GetDirectoryName(New Uri(GetType(DataHelper).Assembly.CodeBase).LocalPath), dataFile)
     End Function
 
 End Class

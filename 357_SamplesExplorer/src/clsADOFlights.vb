@@ -59,7 +59,7 @@ Public Class clsADOFlights
             If String.IsNullOrEmpty(dataFile) Then
                 CreateDataAdapters()
             Else
-                m_dsSample.ReadXml(System.IO.Path.Combine(System.IO.Path.GetDirectoryName(New Uri(GetType(clsADOFlights).Assembly.CodeBase).LocalPath), dataFile))
+                m_dsSample.ReadXml(DataHelper.DataFilePath(dataFile))
             End If
 
             ' Create data relations

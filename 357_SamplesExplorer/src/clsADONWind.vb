@@ -18,7 +18,7 @@ Public Class clsADONWind
     Public Sub New()
         Dim dataFile As String = System.Configuration.ConfigurationManager.AppSettings("NWindDataFile")
         If Not String.IsNullOrEmpty(dataFile) Then
-            m_dsCustomers.ReadXml(System.IO.Path.Combine(System.IO.Path.GetDirectoryName(New Uri(GetType(clsADONWind).Assembly.CodeBase).LocalPath), dataFile))
+            m_dsCustomers.ReadXml(DataHelper.DataFilePath(dataFile))
             Return
         End If
 

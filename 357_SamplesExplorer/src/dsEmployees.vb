@@ -71,7 +71,7 @@ Public MustInherit Class EmployeesDataAdapterBase
     Public Function Fill(ByVal table As DataTable) As Integer
         Dim dataFile As String = System.Configuration.ConfigurationManager.AppSettings("EmployeesDataFile")
         Dim source As New DataSet
-        source.ReadXml(Path.Combine(Path.GetDirectoryName(New Uri(GetType(EmployeesDataAdapterBase).Assembly.CodeBase).LocalPath), dataFile))
+        source.ReadXml(DataHelper.DataFilePath(dataFile))
         If Me.ClearBeforeFill Then
             table.Clear()
         End If

@@ -387,7 +387,7 @@ Partial Public Class frmExcelStyleFiltering
             ' file of its Products and Categories tables (beside the exe), read here instead.
             Dim dataFile As String = System.Configuration.ConfigurationManager.AppSettings("NWindProductsDataFile")
             If Not String.IsNullOrEmpty(dataFile) Then
-                _dataSet.ReadXml(System.IO.Path.Combine(System.IO.Path.GetDirectoryName(New Uri(GetType(NWindData).Assembly.CodeBase).LocalPath), dataFile))
+                _dataSet.ReadXml(DataHelper.DataFilePath(dataFile))
             End If
         End Sub 'New
 

@@ -49,11 +49,11 @@ Public Class FormsTests
             box.Select(0, 6)
             Dim manager As UltraToolbarsManager = Field(Of UltraToolbarsManager)(doc, "ultraToolbarsManager1")
             CType(manager.Tools("Bold"), StateButtonTool).Checked = True
-            Handle(doc, "ultraToolbarsManager1_ToolClick", manager, New ToolClickEventArgs(manager.Tools("Bold")))
+            Click(doc, "ultraToolbarsManager1_ToolClick", "Bold")
             Assert.True(box.SelectionFont.Bold)
 
             doc.GetType().GetField("FullFileName").SetValue(doc, file)
-            Handle(doc, "ultraToolbarsManager1_ToolClick", manager, New ToolClickEventArgs(manager.Tools("Save")))
+            Click(doc, "ultraToolbarsManager1_ToolClick", "Save")
             Assert.True(IO.File.Exists(file))
             Dim mru As ListTool = CType(Field(Of UltraToolbarsManager)(main, "ultraToolbarsManager1").Tools("MRUList"), ListTool)
             Assert.Equal(file, mru.ListToolItems(0).Key)
@@ -82,8 +82,7 @@ Public Class FormsTests
             Assert.NotEqual(Color.White.ToArgb(), image.GetPixel(35, 10).ToArgb())
 
             board.GetType().GetField("FullFileName").SetValue(board, file)
-            Dim manager As UltraToolbarsManager = Field(Of UltraToolbarsManager)(board, "ultraToolbarsManager1")
-            Handle(board, "WhiteBoardUltraToolbarsManager_ToolClick", manager, New ToolClickEventArgs(manager.Tools("Save")))
+            Click(board, "WhiteBoardUltraToolbarsManager_ToolClick", "Save")
             Assert.True(IO.File.Exists(file))
             Dim mru As ListTool = CType(Field(Of UltraToolbarsManager)(main, "ultraToolbarsManager1").Tools("MRUList"), ListTool)
             Assert.Equal(file, mru.ListToolItems(0).Key)

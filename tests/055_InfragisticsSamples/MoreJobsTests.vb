@@ -9,11 +9,6 @@ Imports Xunit
 
 Public Class MoreJobsTests
 
-    Private Shared Sub Click(form As Form, handler As String, key As String)
-        Dim manager As UltraToolbarsManager = Field(Of UltraToolbarsManager)(form, "ultraToolbarsManager1")
-        Handle(form, handler, manager, New ToolClickEventArgs(manager.Tools(key)))
-    End Sub
-
     <Fact>
     Public Sub RtfTools_AlignItalicCopyAndPaste()
         Dim doc As Form = Shown("RTFDocumentForm")

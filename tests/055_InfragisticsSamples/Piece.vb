@@ -1,5 +1,6 @@
 Imports System.Reflection
 Imports Infragistics.Samples
+Imports Infragistics.Win.UltraWinToolbars
 
 ''' <summary>Reaches the part's forms and their private controls and handlers.</summary>
 Friend Module Piece
@@ -27,6 +28,12 @@ Friend Module Piece
 
     Friend Sub Handle(target As Object, handler As String, ParamArray args() As Object)
         target.GetType().GetMethod(handler, Flags).Invoke(target, args)
+    End Sub
+
+    ''' <summary>Calls the form's tool click handler with the tool of the key on its ultraToolbarsManager1.</summary>
+    Friend Sub Click(form As Form, handler As String, key As String)
+        Dim manager As UltraToolbarsManager = Field(Of UltraToolbarsManager)(form, "ultraToolbarsManager1")
+        Handle(form, handler, manager, New ToolClickEventArgs(manager.Tools(key)))
     End Sub
 
 End Module

@@ -9,10 +9,6 @@ Imports Xunit
 ' The part's second program: the standalone explorer bar screen (TouchEnabledExplorerBar.Form1).
 Public Class Form1Tests
 
-    Private Shared Function Find(Of T As Control)(form As Form, name As String) As T
-        Return DirectCast(form.Controls.Find(name, True).Single(), T)
-    End Function
-
     Private Shared Function Field(form As TouchEnabledExplorerBar.Form1, name As String) As FieldInfo
         Return GetType(TouchEnabledExplorerBar.Form1).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic)
     End Function

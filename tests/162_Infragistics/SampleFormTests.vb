@@ -9,10 +9,6 @@ Imports Xunit
 
 Public Class SampleFormTests
 
-    Private Shared Function Find(Of T As Control)(form As Form, name As String) As T
-        Return DirectCast(form.Controls.Find(name, True).Single(), T)
-    End Function
-
     Private Shared Function Touch(form As SampleForm) As UltraTouchProvider
         Return DirectCast(GetType(SampleForm).GetField("ultraTouchProvider1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form), UltraTouchProvider)
     End Function

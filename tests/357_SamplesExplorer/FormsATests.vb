@@ -13,43 +13,14 @@ Imports Xunit
 ' opens them.
 Public Class FormsATests
 
-    Private Shared Function NewExplorer() As frmMain
-        ' The data files are relative to the exe's folder.
-        Dim folder As String = Path.GetDirectoryName(New Uri(GetType(frmMain).Assembly.CodeBase).LocalPath)
-        Environment.CurrentDirectory = folder
-        ' The sample pictures are found from the exe's folder; under the test runner the exe is
-        ' the runner, so the path is pointed at the part's Graphics folder beside the tested assembly.
-        GetType(clsSamplesPath).GetField("samplesGraphicsPath", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Path.Combine(folder, "Graphics"))
-        Return New frmMain()
-    End Function
-
     ''' <summary>Shows the explorer, selects the sample's node and returns the form it opened.</summary>
     Private Shared Function OpenSample(Of T As Form)(ByVal explorer As frmMain, ByVal key As String) As T
-        explorer.Show()
         ' A form that throws while opening makes the explorer show the message in a box.
-        Dim shown As List(Of String) = CloseDialogsWhile(
-            Sub()
-                For Each category As UltraTreeNode In explorer.samplesTree.Nodes
-                    For Each sample As UltraTreeNode In category.Nodes
-                        If sample.Key = key Then
-                            explorer.samplesTree.ActiveNode = sample
-                            sample.Selected = True
-                        End If
-                    Next
-                Next
-            End Sub)
+        Dim shown As New List(Of String)
+        Dim form As T = TestHelpers.OpenSample(Of T)(explorer, key, shown)
         Assert.Empty(shown)
-        Dim form As T = explorer.MdiChildren.OfType(Of T)().Last()
-        Application.DoEvents()
+        Assert.NotNull(form)
         Return form
-    End Function
-
-    ''' <summary>A non-public member of the form (a WithEvents control is a property over a field).</summary>
-    Private Shared Function Field(Of T)(ByVal owner As Object, ByVal name As String) As T
-        Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
-        Dim p As PropertyInfo = owner.GetType().GetProperty(name, flags)
-        If p IsNot Nothing Then Return DirectCast(p.GetValue(owner, Nothing), T)
-        Return DirectCast(owner.GetType().GetField(name, flags).GetValue(owner), T)
     End Function
 
     ''' <summary>The appearance picker the form opened (shown, not modal), closed by the caller.</summary>
@@ -70,30 +41,6 @@ Public Class FormsATests
             picker.Dispose()
         Next
     End Sub
-
-    Private Shared Sub Invoke(ByVal owner As Object, ByVal name As String, ByVal ParamArray args As Object())
-        owner.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(owner, args)
-    End Sub
-
-    ''' <summary>Runs the action while a timer closes the modal dialogs (message boxes) it opens; returns their texts.</summary>
-    Private Shared Function CloseDialogsWhile(ByVal action As Action) As List(Of String)
-        Dim texts As New List(Of String)
-        Dim closer As New Timer() With {.Interval = 100}
-        AddHandler closer.Tick, Sub(s, e)
-                                    For Each open As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                                        texts.Add(open.Text & " " & String.Join(" ", open.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
-                                        open.DialogResult = DialogResult.Cancel
-                                        open.Close()
-                                    Next
-                                End Sub
-        closer.Start()
-        Try
-            action()
-        Finally
-            closer.Dispose()
-        End Try
-        Return texts
-    End Function
 
     ' frmExcelExport: the grid shows the flights data file; each button exports it to its file.
     <Fact>

@@ -13,63 +13,11 @@ Imports Xunit
 ' frm52MiscFeatures, opened from the explorer's tree as the program opens it.
 Public Class FormsCTests
 
-    Private Shared Function NewExplorer() As frmMain
-        Dim folder As String = Path.GetDirectoryName(New Uri(GetType(frmMain).Assembly.CodeBase).LocalPath)
-        Environment.CurrentDirectory = folder
-        GetType(clsSamplesPath).GetField("samplesGraphicsPath", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Path.Combine(folder, "Graphics"))
-        Return New frmMain()
-    End Function
-
-    ''' <summary>Shows the explorer, selects the sample's node and returns the form it opened; the texts of message boxes shown meanwhile go to shown.</summary>
-    Private Shared Function OpenSample(Of T As Form)(ByVal explorer As frmMain, ByVal key As String, ByVal shown As List(Of String)) As T
-        explorer.Show()
-        shown.AddRange(CloseDialogsWhile(
-            Sub()
-                For Each category As UltraTreeNode In explorer.samplesTree.Nodes
-                    For Each sample As UltraTreeNode In category.Nodes
-                        If sample.Key = key Then
-                            explorer.samplesTree.ActiveNode = sample
-                            sample.Selected = True
-                        End If
-                    Next
-                Next
-            End Sub))
-        Application.DoEvents()
-        Return explorer.MdiChildren.OfType(Of T)().LastOrDefault()
-    End Function
-
     Private Shared Function Open52(ByVal explorer As frmMain) As frm52MiscFeatures
         Dim shown As New List(Of String)
         Dim form As frm52MiscFeatures = OpenSample(Of frm52MiscFeatures)(explorer, "MiscFeatures52", shown)
         Assert.Empty(shown)
         Return form
-    End Function
-
-    Private Shared Function Field(Of T)(ByVal owner As Object, ByVal name As String) As T
-        Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
-        Dim p As PropertyInfo = owner.GetType().GetProperty(name, flags)
-        If p IsNot Nothing Then Return DirectCast(p.GetValue(owner, Nothing), T)
-        Return DirectCast(owner.GetType().GetField(name, flags).GetValue(owner), T)
-    End Function
-
-    ''' <summary>Runs the action while a timer closes the modal dialogs (message boxes) it opens; returns their texts.</summary>
-    Private Shared Function CloseDialogsWhile(ByVal action As Action) As List(Of String)
-        Dim texts As New List(Of String)
-        Dim closer As New Timer() With {.Interval = 100}
-        AddHandler closer.Tick, Sub(s, e)
-                                    For Each open As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                                        texts.Add(open.Text & " " & String.Join(" ", open.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
-                                        open.DialogResult = DialogResult.Cancel
-                                        open.Close()
-                                    Next
-                                End Sub
-        closer.Start()
-        Try
-            action()
-        Finally
-            closer.Dispose()
-        End Try
-        Return texts
     End Function
 
     Private Shared Sub SelectTab(ByVal form As frm52MiscFeatures, ByVal key As String)
@@ -107,10 +55,6 @@ Public Class FormsCTests
         Finally
             explorer.Dispose()
         End Try
-    End Sub
-
-    Private Shared Sub Invoke(ByVal owner As Object, ByVal name As String, ByVal ParamArray args As Object())
-        owner.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(owner, args)
     End Sub
 
     ' frm52MiscFeatures: double-click events of cells, rows and headers are logged on their tab only; Clear Log empties the log.

@@ -103,9 +103,10 @@ namespace Infragistics.Win
                 || ((props & AppearancePropFlags.ImageHAlign) != 0 && this.ImageHAlign != HAlign.Default)
                 || ((props & AppearancePropFlags.ImageVAlign) != 0 && this.ImageVAlign != VAlign.Default);
         }
-    		public void ResetBackColor()
-		{
-			this.BackColor = System.Drawing.Color.Empty;
-		}
-	}
+
+        public void ResetBackColor()
+        {
+            this.BackColor = System.Drawing.Color.Empty;
+        }
+    }
 }

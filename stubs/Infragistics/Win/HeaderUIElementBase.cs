@@ -18,8 +18,5 @@ namespace Infragistics.Win
 
 		internal bool Clickable { get; private set; }
 		internal bool Draggable { get; private set; }
-
-		/// <summary>The item that supplies the header's tool tip (kept; the stand-in shows no tool tips itself).</summary>
-		public IToolTipItem ToolTipItem { get; set; }
 	}
 }

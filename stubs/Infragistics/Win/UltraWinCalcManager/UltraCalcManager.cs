@@ -100,15 +100,9 @@ namespace Infragistics.Win.UltraWinCalcManager
 						continue;
 					foreach (Infragistics.Win.UltraWinGrid.UltraGridRow row in grid.Rows)
 					{
-						bool resolved = true;
+						bool resolved;
 						// [//name]: a named reference (or another value the manager knows), then [Key]: the row's cell.
-						string expression = System.Text.RegularExpressions.Regex.Replace(column.Formula, @"\[//([^\]]+)\]", match =>
-						{
-							string text;
-							if (!TryResolveReference(match.Groups[1].Value.Trim(), out text))
-								resolved = false;
-							return text ?? "0";
-						});
+						string expression = ResolveReferences(column.Formula, out resolved);
 						expression = System.Text.RegularExpressions.Regex.Replace(expression, @"\[([^\]/]+)\]", match =>
 						{
 							Infragistics.Win.UltraWinGrid.UltraGridColumn source = grid.DisplayLayout.Bands[0].Columns[match.Groups[1].Value.Trim()];
@@ -177,14 +171,8 @@ namespace Infragistics.Win.UltraWinCalcManager
 			{
 				if (string.IsNullOrWhiteSpace(pair.Value.Formula))
 					continue;
-				bool resolved = true;
-				string expression = System.Text.RegularExpressions.Regex.Replace(pair.Value.Formula, @"\[//([^\]]+)\]", match =>
-				{
-					string text;
-					if (!TryResolveReference(match.Groups[1].Value.Trim(), out text))
-						resolved = false;
-					return text ?? "0";
-				});
+				bool resolved;
+				string expression = ResolveReferences(pair.Value.Formula, out resolved);
 				if (!resolved)
 					continue;
 				// The calc manager's formulas allow a space between a function's name and its
@@ -283,20 +271,29 @@ namespace Infragistics.Win.UltraWinCalcManager
 			this.namedReferenceDepth++;
 			try
 			{
-				bool resolved = true;
-				string expression = System.Text.RegularExpressions.Regex.Replace(reference.Formula, @"\[//([^\]]+)\]", match =>
-				{
-					string text;
-					if (!TryResolveReference(match.Groups[1].Value.Trim(), out text))
-						resolved = false;
-					return text ?? "0";
-				});
+				bool resolved;
+				string expression = ResolveReferences(reference.Formula, out resolved);
 				return resolved ? Evaluate(expression) : null;
 			}
 			finally
 			{
 				this.namedReferenceDepth--;
 			}
+		}
+
+		/// <summary>The formula with each reference [//...] replaced by the text it stands for (0 where it has none; resolved is then false).</summary>
+		private string ResolveReferences(string formula, out bool resolved)
+		{
+			bool all = true;
+			string expression = System.Text.RegularExpressions.Regex.Replace(formula, @"\[//([^\]]+)\]", match =>
+			{
+				string text;
+				if (!TryResolveReference(match.Groups[1].Value.Trim(), out text))
+					all = false;
+				return text ?? "0";
+			});
+			resolved = all;
+			return expression;
 		}
 
 		/// <summary>

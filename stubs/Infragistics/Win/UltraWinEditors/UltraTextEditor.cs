@@ -88,8 +88,7 @@ namespace Infragistics.Win.UltraWinEditors
 
 		void IEditorButtonOwner.OnEditorButtonClick(EditorButtonEventArgs e)
 		{
-			if (this.EditorButtonClick != null)
-				this.EditorButtonClick(this, e);
+			this.OnEditorButtonClick(e);
 		}
 
 		void IEditorButtonOwner.OnEditorSpinButtonClick(SpinButtonClickEventArgs e)

@@ -24,7 +24,6 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
-		/// <summary>The filter of the band's column at the index.</summary>
 		/// <summary>Drops every condition of every column's filter.</summary>
 		public void ClearAllFilters()
 		{
@@ -47,6 +46,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>How the filters of different columns combine (kept; the stand-in filters no rows).</summary>
 		public FilterLogicalOperator LogicalOperator { get; set; }
 
+		/// <summary>The filter of the band's column at the index.</summary>
 		public ColumnFilter this[int index]
 		{
 			get { return this[this.band.Columns[index]]; }

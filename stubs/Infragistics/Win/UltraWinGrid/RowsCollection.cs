@@ -173,7 +173,7 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			System.Collections.Generic.List<UltraGridRow> visible = System.Linq.Enumerable.ToList(System.Linq.Enumerable.Where(this, r => !r.HiddenResolved));
 			int index = visible.IndexOf(row);
-			return index < 0 ? null : this.GetRowAtVisibleIndex(index + offset);
+			return index < 0 || index + offset < 0 || index + offset >= visible.Count ? null : visible[index + offset];
 		}
 	}
 }

@@ -191,7 +191,6 @@ namespace Infragistics.Win.UltraWinGrid
 			return origin == BandOrigin.PreRowArea ? preRowArea : preRowArea + this.PreRowAreaWidth;
 		}
 
-		/// <summary>Whether any band of the layout is a child of this one (visible ones only when asked).</summary>
 		/// <summary>
 		/// Adds a row to this band under the grid's active row (or the active row's ancestor in the parent band;
 		/// band 0 adds to the grid's rows) and makes it the active row. Null when there is no such parent row.
@@ -260,6 +259,7 @@ namespace Infragistics.Win.UltraWinGrid
 				grid.OnPropertyChanged(new Infragistics.Shared.PropChangeInfo(this, PropertyIds.VisiblePosition));
 		}
 
+		/// <summary>Whether any band of the layout is a child of this one (visible ones only when asked).</summary>
 		public bool HasChildBands(bool excludeHiddenBands)
 		{
 			foreach (UltraGridBand band in this.Layout.Bands)

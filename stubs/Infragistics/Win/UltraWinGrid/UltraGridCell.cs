@@ -62,13 +62,13 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
-		/// <summary>The display text of the column's value list item for the value (or of the item of its editor control: combo editor, option set), else the value as text.</summary>
 		/// <summary>The cell's text; the stand-in applies no input mask, so every mode gives the displayed text.</summary>
 		public string GetText(Infragistics.Win.UltraWinMaskedEdit.MaskMode maskMode)
 		{
 			return this.Text;
 		}
 
+		/// <summary>The display text of the column's value list item for the value (or of the item of its editor control: combo editor, option set), else the value as text.</summary>
 		public string Text
 		{
 			get

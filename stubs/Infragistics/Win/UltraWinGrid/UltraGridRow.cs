@@ -373,7 +373,6 @@ namespace Infragistics.Win.UltraWinGrid
 		public object Tag { get; set; }
 		public Appearance RowSelectorAppearance { get; set; } = new Appearance();
 		public Appearance PreviewAppearance { get; set; } = new Appearance();
-		/// <summary>The row's element where the grid shows it (null when the row is not shown).</summary>
 		/// <summary>Whether printing starts a new page at this row (kept).</summary>
 		public bool StartsNewPrintedPage { get; set; }
 
@@ -391,6 +390,7 @@ namespace Infragistics.Win.UltraWinGrid
 			return this.GetUIElement(this.Grid == null ? null : this.Grid.ActiveRowScrollRegion);
 		}
 
+		/// <summary>The row's element where the grid shows it (null when the row is not shown).</summary>
 		public UIElement GetUIElement(RowScrollRegion rowScrollRegion)
 		{
 			System.Drawing.Rectangle? rect = this.Grid == null ? null : this.Grid.GetRowRect(this);

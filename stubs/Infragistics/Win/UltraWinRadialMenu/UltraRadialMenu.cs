@@ -64,8 +64,7 @@ namespace Infragistics.Win.UltraWinRadialMenu
 					value = new RadialMenuTool();
 				this.centerTool = value;
 				this.navigation.Clear();
-				if (value != null)
-					value.InitializeRadialMenu(this);
+				value.InitializeRadialMenu(this);
 			}
 		}
 

@@ -217,10 +217,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>The first day of the week (by FirstDayOfWeek, else the culture's) that holds the date.</summary>
 		public System.DateTime GetDateForFirstDayOfWeek(System.DateTime date)
 		{
-			System.DayOfWeek first = this.FirstDayOfWeek == FirstDayOfWeek.Default
-				? System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek
-				: (System.DayOfWeek)(int)this.FirstDayOfWeek;
-			int back = ((int)date.DayOfWeek - (int)first + 7) % 7;
+			int back = ((int)date.DayOfWeek - (int)this.FirstDayOfWeekResolved + 7) % 7;
 			return date.Date.AddDays(-back);
 		}
 

@@ -217,7 +217,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 			get { return this.daysOfWeekLook; }
 		}
-			private Appearance trailingDayAppearance;
+
+		private Appearance trailingDayAppearance;
 
 		public Appearance TrailingDayAppearance
 		{

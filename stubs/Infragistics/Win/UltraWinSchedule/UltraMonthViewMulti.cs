@@ -213,11 +213,7 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		internal System.DayOfWeek FirstDayOfWeekResolved
 		{
-			get
-			{
-				FirstDayOfWeek first = this.CalendarInfo.FirstDayOfWeek;
-				return first == FirstDayOfWeek.Default ? System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek : (System.DayOfWeek)(int)first;
-			}
+			get { return this.CalendarInfo.FirstDayOfWeekResolved; }
 		}
 
 		private MonthViewMulti.UltraMonthViewMultiUIElement element;

@@ -9,14 +9,25 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		{
 		}
 
+		/// <summary>Inserts the group; a group's Index is kept at its place here.</summary>
 		internal void Insert(int index, MdiTabGroup group)
 		{
 			this.Items.Insert(index, group);
+			this.Reindex();
 		}
 
 		internal bool Remove(MdiTabGroup group)
 		{
-			return this.Items.Remove(group);
+			if (!this.Items.Remove(group))
+				return false;
+			this.Reindex();
+			return true;
+		}
+
+		private void Reindex()
+		{
+			for (int i = 0; i < this.Items.Count; i++)
+				this.Items[i].Index = i;
 		}
 	}
 }

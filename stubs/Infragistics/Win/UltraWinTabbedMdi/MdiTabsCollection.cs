@@ -10,14 +10,20 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		{
 		}
 
+		/// <summary>Adds the tab at the end; a tab's Index is kept at its place here.</summary>
 		internal void Add(MdiTab tab)
 		{
+			tab.Index = this.Items.Count;
 			this.Items.Add(tab);
 		}
 
 		internal bool Remove(MdiTab tab)
 		{
-			return this.Items.Remove(tab);
+			if (!this.Items.Remove(tab))
+				return false;
+			for (int i = 0; i < this.Items.Count; i++)
+				this.Items[i].Index = i;
+			return true;
 		}
 	}
 }

@@ -52,7 +52,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		public event StoreTabEventHandler StoreTab;
 		public event RestoreTabEventHandler RestoreTab;
 
-		// The tab events (the stand-in keeps no tabs of its own: they are raised by whoever drives the tabs).
+		// The tab events (the tab model below raises those its changes drive; the others are raised by whoever drives the tabs).
 		public event MdiTabContextMenuEventHandler InitializeContextMenu;
 		public event MdiTabEventHandler InitializeTab;
 		public event MdiTabGroupEventHandler InitializeTabGroup;
@@ -441,7 +441,6 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 				this.InitializeTab(this, new MdiTabEventArgs(tab));
 			// A form not shown yet waits among the hidden tabs until it is.
 			this.HiddenTabs.Add(tab);
-			this.Reindex(this.HiddenTabs);
 			if (form.Visible)
 				this.DisplayTab(tab);
 			this.NotifyPropChange(TabbedMdiPropertyIds.Tabs);
@@ -461,11 +460,10 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			{
 				group.Tabs.Remove(tab);
 				tab.TabGroup = null;
-				this.Reindex(group.Tabs);
 				this.RemoveGroupIfEmpty(group);
 			}
-			else if (this.HiddenTabs.Remove(tab))
-				this.Reindex(this.HiddenTabs);
+			else
+				this.HiddenTabs.Remove(tab);
 			if (this.TabClosed != null && !this.IsParentGoing())
 				this.TabClosed(this, new MdiTabEventArgs(tab));
 			this.NotifyPropChange(TabbedMdiPropertyIds.Tabs);
@@ -484,11 +482,9 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			MdiTabGroup group = this.lastActivatedTab != null && this.lastActivatedTab != tab ? this.lastActivatedTab.TabGroup : null;
 			if (group == null)
 				group = this.TabGroups.Count > 0 ? this.TabGroups[0] : this.CreateGroup(0);
-			if (this.HiddenTabs.Remove(tab))
-				this.Reindex(this.HiddenTabs);
+			this.HiddenTabs.Remove(tab);
 			group.Tabs.Add(tab);
 			tab.TabGroup = group;
-			this.Reindex(group.Tabs);
 			if (this.TabDisplayed != null)
 				this.TabDisplayed(this, new MdiTabEventArgs(tab));
 			this.NotifyPropChange(TabbedMdiPropertyIds.Tabs);
@@ -499,9 +495,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			MdiTabGroup group = tab.TabGroup;
 			group.Tabs.Remove(tab);
 			tab.TabGroup = null;
-			this.Reindex(group.Tabs);
 			this.HiddenTabs.Add(tab);
-			this.Reindex(this.HiddenTabs);
 			this.RemoveGroupIfEmpty(group);
 			this.NotifyPropChange(TabbedMdiPropertyIds.Tabs);
 		}
@@ -510,7 +504,6 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		{
 			MdiTabGroup group = new MdiTabGroup();
 			this.TabGroups.Insert(index, group);
-			this.ReindexGroups();
 			if (this.InitializeTabGroup != null)
 				this.InitializeTabGroup(this, new MdiTabGroupEventArgs(group));
 			this.NotifyPropChange(TabbedMdiPropertyIds.TabGroups);
@@ -521,30 +514,15 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		{
 			if (group.Tabs.Count > 0 || !this.TabGroups.Remove(group))
 				return;
-			this.ReindexGroups();
 			this.NotifyPropChange(TabbedMdiPropertyIds.TabGroups);
-		}
-
-		private void ReindexGroups()
-		{
-			for (int i = 0; i < this.TabGroups.Count; i++)
-				this.TabGroups[i].Index = i;
-		}
-
-		private void Reindex(System.Collections.Generic.IList<MdiTab> list)
-		{
-			for (int i = 0; i < list.Count; i++)
-				list[i].Index = i;
 		}
 
 		private void MoveTab(MdiTab tab, MdiTabGroup target)
 		{
 			MdiTabGroup source = tab.TabGroup;
 			source.Tabs.Remove(tab);
-			this.Reindex(source.Tabs);
 			target.Tabs.Add(tab);
 			tab.TabGroup = target;
-			this.Reindex(target.Tabs);
 			this.RemoveGroupIfEmpty(source);
 			if (this.TabMoved != null)
 				this.TabMoved(this, new MdiTabEventArgs(tab));

@@ -338,20 +338,8 @@ namespace Infragistics.Win.UltraWinTree
 		private List<UltraTreeNode> VisibleNodeList()
 		{
 			List<UltraTreeNode> list = new List<UltraTreeNode>();
-			AddVisible(this.nodes, list);
+			AddVisibleNodes(this.nodes, list);
 			return list;
-		}
-
-		private static void AddVisible(TreeNodesCollection nodes, List<UltraTreeNode> list)
-		{
-			foreach (UltraTreeNode node in nodes)
-			{
-				if (!node.Visible)
-					continue;
-				list.Add(node);
-				if (node.Expanded && node.HasNodes)
-					AddVisible(node.Nodes, list);
-			}
 		}
 
 		/// <summary>The state the actions depend on: the active node, its place and expansion, the selection, editing.</summary>

@@ -53,13 +53,13 @@ namespace Infragistics.Win.UltraWinTree
 		public AllowCellEdit AllowCellEdit { get; set; }
 		private bool expanded;
 
-		/// <summary>Expanding raises the tree's BeforeExpand first; a cancel leaves the node collapsed.</summary>
 		/// <summary>Whether the node shows in the tree's visible area (the stand-in tree shows every node).</summary>
 		public bool IsInView
 		{
 			get { return true; }
 		}
 
+		/// <summary>Expanding raises the tree's BeforeExpand first; a cancel leaves the node collapsed.</summary>
 		public bool Expanded
 		{
 			get { return this.expanded; }
@@ -94,7 +94,6 @@ namespace Infragistics.Win.UltraWinTree
 			get { return this.cells ?? (this.cells = new UltraTreeNodeCellsCollection(this)); }
 		}
 
-		/// <summary>The column set the node shows: the tree's root column set.</summary>
 		/// <summary>The node's own override's column set, else its level's, else the one its bound nodes collection was given, else the tree's root column set.</summary>
 		public UltraTreeColumnSet DisplayColumnSetResolved
 		{

@@ -49,8 +49,8 @@ namespace Infragistics.Documents.Excel.Sorting
 				lines.Add(values);
 			}
 			System.StringComparison comparison = this.CaseSensitive ? System.StringComparison.Ordinal : System.StringComparison.OrdinalIgnoreCase;
-			System.Collections.Generic.List<object[]> sorted = System.Linq.Enumerable.ToList(System.Linq.Enumerable.OrderBy(lines, l => 0));
-			sorted.Sort((a, b) =>
+			// OrderBy is stable: lines that compare equal keep their order.
+			System.Collections.Generic.List<object[]> sorted = System.Linq.Enumerable.ToList(System.Linq.Enumerable.OrderBy(lines, l => l, System.Collections.Generic.Comparer<object[]>.Create((a, b) =>
 			{
 				foreach (System.Collections.Generic.KeyValuePair<RelativeIndex, SortCondition> condition in this.SortConditions)
 				{
@@ -60,8 +60,8 @@ namespace Infragistics.Documents.Excel.Sorting
 					if (result != 0)
 						return condition.Value.SortDirection == SortDirection.Descending && a[condition.Key.Index] != null && b[condition.Key.Index] != null ? -result : result;
 				}
-				return lines.IndexOf(a).CompareTo(lines.IndexOf(b));
-			});
+				return 0;
+			})));
 			for (int line = 0; line < lineCount; line++)
 				for (int i = 0; i < lineLength; i++)
 					this.CellAt(rows, line, i).Value = sorted[line][i];

@@ -9,6 +9,7 @@ namespace Infragistics.Documents.Reports.RTF
 	public class Reader
 	{
 		private static readonly Dictionary<string, int> Symbols = new Dictionary<string, int> { { "par", 71 }, { "sect", 83 }, { "page", 62 }, { "tx", 103 } };
+		private static readonly Regex ControlPattern = new Regex(@"\G\\([a-z]+)(-?\d+)? ?|\G\\'([0-9a-fA-F]{2})|\G\\(.)");
 		private readonly string rtf;
 		private readonly ICallback callback;
 		private Color pendingColor = new Color();
@@ -55,7 +56,7 @@ namespace Infragistics.Documents.Reports.RTF
 				}
 				else if (c == '\\')
 				{
-					Match m = Regex.Match(this.rtf.Substring(i), @"^\\([a-z]+)(-?\d+)? ?|^\\'([0-9a-fA-F]{2})|^\\(.)");
+					Match m = ControlPattern.Match(this.rtf, i);
 					i += Math.Max(1, m.Length);
 					if (m.Groups[3].Success)
 						this.Text(destination, (char)Convert.ToInt32(m.Groups[3].Value, 16), ref fontIndex);

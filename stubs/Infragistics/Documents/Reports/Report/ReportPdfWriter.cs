@@ -365,12 +365,10 @@ namespace Infragistics.Documents.Reports.Report
 		{
 			Margins margins = section.PageMargins;
 			XRect inside = new XRect(margins.Left, margins.Top, pageWidth - margins.Left - margins.Right, pageHeight - margins.Top - margins.Bottom);
-			{
-				string number = (numbering.Template ?? "[Page #]").Replace("[Page #]", pageNumber.ToString()).Replace("[TotalPages]", total.ToString());
-				Text.TextElement text = new Text.TextElement(number) { Style = numbering.Style };
-				text.Alignment = numbering.Alignment == PageNumberAlignment.Right ? TextAlignment.Right : numbering.Alignment == PageNumberAlignment.Center ? TextAlignment.Center : TextAlignment.Left;
-				DrawText(g, text, new XRect(inside.X + numbering.OffsetX, inside.Bottom - 20 + numbering.OffsetY, inside.Width, 20), null);
-			}
+			string number = (numbering.Template ?? "[Page #]").Replace("[Page #]", pageNumber.ToString()).Replace("[TotalPages]", total.ToString());
+			Text.TextElement text = new Text.TextElement(number) { Style = numbering.Style };
+			text.Alignment = numbering.Alignment == PageNumberAlignment.Right ? TextAlignment.Right : numbering.Alignment == PageNumberAlignment.Center ? TextAlignment.Center : TextAlignment.Left;
+			DrawText(g, text, new XRect(inside.X + numbering.OffsetX, inside.Bottom - 20 + numbering.OffsetY, inside.Width, 20), null);
 		}
 
 		private static float MeasureWrapped(Text.TextElement text, float width, XGraphics measure)

@@ -16,14 +16,8 @@ namespace Infragistics.Win.SupportDialogs.RibbonCustomizationProvider
 			this.TabControl = new UltraTabControl { Dock = DockStyle.Fill };
 			UltraTab ribbonTab = this.TabControl.Tabs.Add("customizeRibbon", "Customize Ribbon");
 			UltraTab qatTab = this.TabControl.Tabs.Add("quickAccessToolbar", "Quick Access Toolbar");
-			foreach (UltraTab tab in new[] { ribbonTab, qatTab })
-			{
-				ListBox tools = new ListBox { Dock = DockStyle.Fill };
-				if (manager != null)
-					foreach (ToolBase tool in manager.Tools)
-						tools.Items.Add(tool.SharedProps.Caption ?? tool.Key);
-				tab.TabPage.Controls.Add(tools);
-			}
+			ribbonTab.TabPage.Controls.Add(new RibbonCustomizationControl { ToolbarsManager = manager });
+			qatTab.TabPage.Controls.Add(new QATCustomizationControl { ToolbarsManager = manager });
 			this.TabControl.SelectedTab = customizationType == RibbonCustomizationType.QuickAccessToolbar ? qatTab : ribbonTab;
 
 			FlowLayoutPanel buttons = new FlowLayoutPanel { Dock = DockStyle.Bottom, FlowDirection = FlowDirection.RightToLeft, Height = 36 };

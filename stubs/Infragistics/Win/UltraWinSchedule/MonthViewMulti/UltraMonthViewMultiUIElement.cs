@@ -65,7 +65,7 @@ namespace Infragistics.Win.UltraWinSchedule.MonthViewMulti
 					}
 					top += lineHeight;
 				}
-				DateTime day = first.AddDays(-(((int)first.DayOfWeek - (int)firstDay + 7) % 7));
+				DateTime day = info.GetDateForFirstDayOfWeek(first);
 				for (int w = 0; w < 6; w++)
 				{
 					WeekUIElement week = new WeekUIElement(month, info.GetWeek(day));
