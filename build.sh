@@ -4,7 +4,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
-slns=(Samples/CS/*.sln Samples/VB/*.sln Samples/Showcase/*.sln 297_InfragisticsGuidanceWinFormsFeat/src/FeatureBrowser.csproj stubs/Design/DesignExample/DesignExample.csproj tests/Tests.sln)
+slns=(Samples/CS/*.sln Samples/VB/*.sln Samples/Showcase/*.sln 297_InfragisticsGuidanceWinFormsFeat/src/FeatureBrowser.csproj 057_part/src/Fensarix.Olap.DataSource.v20.2.csproj 076_part/src/TeldeNix.Controls.Charts.XamFinancialChart.csproj 104_part/src/TeldeNix.Controls.Navigation.XamZoomSlider.csproj 314_part/src/Fensarix.Win.UltraWinSpreadsheet.ChartAdapter.v20.2.csproj 085_InfragisticsSamples/src/InfragisticsSamples.vbproj 405_InfragisticsSamplesResourcesSamp/src/SamplesBrowser.csproj stubs/Design/DesignExample/DesignExample.csproj tests/Tests.sln)
 for sln in "${slns[@]}"; do
   [ -f "$sln" ] || continue
   echo "== building $sln"

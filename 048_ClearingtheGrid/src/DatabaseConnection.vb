@@ -8,6 +8,27 @@ Public Class DatabaseConnection
     Private c_strFilePathXML As String = AppPath() & "ig_PersistentValues.XML"
     Private c_strFilePathXSD As String = AppPath() & "ig_PersistentValues.XSD"
 
+    ''' <summary>
+    ''' Mono has no OleDb (even a new connection fails when it is finalized): the NWindDataFile
+    ''' setting names a DataSet file of the database's tables, beside the exe, that the data classes
+    ''' read instead, and then no connection is made. Nothing where the setting is not given.
+    ''' </summary>
+    Public Shared ReadOnly Property DataFile As String
+        Get
+            Return System.Configuration.ConfigurationManager.AppSettings("NWindDataFile")
+        End Get
+    End Property
+
+    ''' <summary>The table of the DataFile (Nothing where no DataFile is given).</summary>
+    Public Shared Function DataFileTable(ByVal tableName As String) As DataTable
+        If String.IsNullOrEmpty(DataFile) Then Return Nothing
+        Dim data As New DataSet
+        data.ReadXml(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, DataFile))
+        Dim table As DataTable = data.Tables(tableName)
+        data.Tables.Remove(table)
+        Return table
+    End Function
+
     Public Property ConnectionString As String
         Get
             ' Try to open the connection.  Let the user input a connection string

@@ -14,7 +14,7 @@ Public Class NWCustomer
 
         ' This method returns the data table for customers.
 
-        Dim dataTable_Customers As DataTable = New DataTable
+        Dim dataTable_Customers As DataTable = DatabaseConnection.DataFileTable("Customers")
 
         ' Create a new data adapter for this query and a command builder
         c_dataAdapter_Customers = New OleDbDataAdapter
@@ -22,27 +22,31 @@ Public Class NWCustomer
         ' The adapter is replaced on each call, so the field holds commands for the latest table
         ' only.
         With c_dataAdapter_Customers
-            ' Set up the fill query.
-            Dim sqlCmd As New OleDbCommand
-            sqlCmd.CommandType = CommandType.Text
-            sqlCmd.CommandText = "SELECT * FROM Customers"
-            sqlCmd.Connection = v_dataConnection
-            .SelectCommand = sqlCmd
+            ' Without OleDb (Mono) the table comes from the data file that the NWindDataFile setting names.
+            If dataTable_Customers Is Nothing Then
+                dataTable_Customers = New DataTable
+                ' Set up the fill query.
+                Dim sqlCmd As New OleDbCommand
+                sqlCmd.CommandType = CommandType.Text
+                sqlCmd.CommandText = "SELECT * FROM Customers"
+                sqlCmd.Connection = v_dataConnection
+                .SelectCommand = sqlCmd
 
-            ' Generate insert, update and delete commands for the data adapter.
-            Dim builder As OleDbCommandBuilder
-            ' The builder derives commands from SelectCommand, which must already be set. Update
-            ' and delete generation needs key information from Customers, or it throws.
-            builder = New OleDbCommandBuilder(c_dataAdapter_Customers)
+                ' Generate insert, update and delete commands for the data adapter.
+                Dim builder As OleDbCommandBuilder
+                ' The builder derives commands from SelectCommand, which must already be set. Update
+                ' and delete generation needs key information from Customers, or it throws.
+                builder = New OleDbCommandBuilder(c_dataAdapter_Customers)
 
-            ' Getting the commands queries the schema, so the connection must be usable here,
-            ' before Fill.
-            .InsertCommand = builder.GetInsertCommand()
-            .DeleteCommand = builder.GetDeleteCommand()
-            .UpdateCommand = builder.GetUpdateCommand()
+                ' Getting the commands queries the schema, so the connection must be usable here,
+                ' before Fill.
+                .InsertCommand = builder.GetInsertCommand()
+                .DeleteCommand = builder.GetDeleteCommand()
+                .UpdateCommand = builder.GetUpdateCommand()
 
-            ' Fill the table.
-            .Fill(dataTable_Customers)
+                ' Fill the table.
+                .Fill(dataTable_Customers)
+            End If
             ' The isnull calls in the next expression keep one null part from nulling the whole
             ' column. City Seattle, Region null, PostalCode 98101 gives "Seattle,  98101".
             dataTable_Customers.TableName = "Customers"

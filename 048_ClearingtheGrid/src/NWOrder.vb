@@ -11,6 +11,10 @@ Public Class NWOrder
 
         ' This method makes a call to the database, and returns a data table.
 
+        ' Without OleDb (Mono) the table comes from the data file that the NWindDataFile setting names.
+        Dim fromFile As DataTable = DatabaseConnection.DataFileTable("Orders")
+        If fromFile IsNot Nothing Then Return fromFile
+
         Dim dataTable_Orders As DataTable = New DataTable
 
         ' This adapter field is reused across calls, and each call replaces its select, insert,

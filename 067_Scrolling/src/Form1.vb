@@ -8,7 +8,9 @@ Public Class Form1
     ''******************************************************************************
     ''Create our Data Connection
     ''******************************************************************************
-    Dim c_dataConnection As New System.Data.OleDb.OleDbConnection
+    ''Mono has no OleDb: with DatabaseConnection.DataFile the data classes read the data file,
+    ''and no connection is made.
+    Dim c_dataConnection As System.Data.OleDb.OleDbConnection = If(String.IsNullOrEmpty(DatabaseConnection.DataFile), New System.Data.OleDb.OleDbConnection, Nothing)
 
 #Region " Windows Form Designer generated code "
 
@@ -46,7 +48,7 @@ Public Class Form1
         ''******************************************************************************
         ''Set Connection String to Default Value in Control
         ''******************************************************************************
-        c_dataConnection.ConnectionString = c_igDataConnection.ConnectionString
+        If c_dataConnection IsNot Nothing Then c_dataConnection.ConnectionString = c_igDataConnection.ConnectionString
 
     End Sub
 

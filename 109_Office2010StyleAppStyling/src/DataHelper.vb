@@ -33,6 +33,18 @@ Public Class DataHelper
     ''' All rows of the table, in a DataTable of the table's name.
     ''' </summary>
     Public Function GetTable(ByVal tableName As String) As DataTable
+        ' An Access database can't be opened under Mono (no Jet/OleDb): the setting named after the
+        ' database (UltraGridDataFile for UltraGrid.mdb, FlightsDataFile, NWindDataFile) names a
+        ' DataSet file of its tables, beside the exe, that is read instead.
+        Dim dataFile As String = System.Configuration.ConfigurationManager.AppSettings(Path.GetFileNameWithoutExtension(fileName) & "DataFile")
+        If Not String.IsNullOrEmpty(dataFile) Then
+            Dim data As New DataSet
+            data.ReadXml(Path.Combine(DataPath, dataFile))
+            Dim fromFile As DataTable = data.Tables(tableName)
+            data.Tables.Remove(fromFile)
+            Return fromFile
+        End If
+
         Dim table As New DataTable(tableName)
         Using connection As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DatabasePath)
             Using command As New OleDbCommand(tableName, connection)

@@ -16,8 +16,9 @@ Public Class Form1
 
     ''' <summary>
     ''' Both buttons share this one connection. Its connection string is set in Form1_Load.
+    ''' With DatabaseConnection.DataFile (Mono has no OleDb) none is made: the add-ons read the data file.
     ''' </summary>
-    Private c_dataConnection As New OleDb.OleDbConnection
+    Private c_dataConnection As OleDb.OleDbConnection = If(String.IsNullOrEmpty(DatabaseConnection.DataFile), New OleDb.OleDbConnection, Nothing)
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Get and Apply Isl
@@ -25,7 +26,7 @@ Public Class Form1
         Infragistics.Win.AppStyling.StyleManager.Load(styleLibrary.GetIsl())
 
         'Get Database Connection (String)
-        c_dataConnection.ConnectionString = (New DatabaseConnection()).ConnectionString
+        If c_dataConnection IsNot Nothing Then c_dataConnection.ConnectionString = (New DatabaseConnection()).ConnectionString
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -13,6 +13,9 @@ Public Class clsCustomerData
 
     ''' <summary>Runs the query on the connection (opened for the read if it was closed).</summary>
     Friend Shared Function ReadTable(ByVal connection As IDbConnection, ByVal name As String, ByVal sql As String) As DataTable
+        ' No connection is made where the NWindDataFile setting names a data file (Mono has no
+        ' OleDb): the table comes from that file, with the columns that the query selects.
+        If connection Is Nothing Then Return DatabaseConnection.DataFileTable(name).DefaultView.ToTable(name, False, sql.Substring(7, sql.IndexOf(" FROM ") - 7).Split(","c).Select(Function(c) c.Trim()).ToArray())
         Dim table As New DataTable(name)
         Dim wasClosed As Boolean = connection.State = ConnectionState.Closed
         If wasClosed Then connection.Open()

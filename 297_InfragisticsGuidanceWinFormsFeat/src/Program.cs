@@ -47,6 +47,12 @@ namespace Infragistics.Guidance.WinForms.FeatureBrowser
                     // from HKEY_CLASSES_ROOT.
                     using (RegistryKey key = Registry.ClassesRoot.OpenSubKey(Settings.Default.DataDirectoryRegKey + "20.2\\WinDataDir"))
                     {
+                        // Where the key is missing (as under Mono) the WinDataDir setting names the
+                        // data folder, relative to the exe.
+                        string dataDir = System.Configuration.ConfigurationManager.AppSettings["WinDataDir"];
+                        if (key == null && !String.IsNullOrEmpty(dataDir))
+                            return _applicationDataFolder = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, dataDir));
+
                         if (key == null)
                         {
                             MessageBox.Show(Resources.ErrorMsg_MissingRegKey, Resources.ErrorTitle_MissingRegKey, MessageBoxButtons.OK, MessageBoxIcon.Error);

@@ -9,9 +9,10 @@ namespace SamplesBrowser
 
 		private void LaunchSampleTimer_Tick(object sender, System.EventArgs e)
 		{
-			// Stop polling when no process is awaited or its main window exists; MainWindowHandle
-			// stays zero until that window is created.
-			if (this.processAwaitingLaunch == null || this.processAwaitingLaunch.MainWindowHandle != IntPtr.Zero)
+			// Stop polling when no process is awaited, it has exited, or it has started: its main window
+			// exists (MainWindowHandle stays zero until then; Mono reports none for another process, so
+			// there a running process counts as started).
+			if (this.processAwaitingLaunch == null || this.processAwaitingLaunch.HasExited || this.processAwaitingLaunch.MainWindowHandle != IntPtr.Zero || Type.GetType("Mono.Runtime") != null)
 				this.StopLaunchSampleTimer();
 		}
 

@@ -107,6 +107,49 @@ namespace AppointmentDialog2007CS.Tests
             Assert.Same(info.Category.Appearance, this.appointment.Appearance);
         }
 
+        /// <summary>The item that shows a tool's caption on the strips under the control (the ribbon's tabs, groups and toolbars).</summary>
+        private static ToolStripItem ShownItem(Control root, string text)
+        {
+            foreach (Control child in root.Controls)
+            {
+                ToolStrip strip = child as ToolStrip;
+                ToolStripItem item = strip != null ? strip.Items.Cast<ToolStripItem>().FirstOrDefault(i => i.Text == text) : ShownItem(child, text);
+                if (item != null)
+                    return item;
+            }
+            return null;
+        }
+
+        [Fact]
+        public void RibbonSaveButton_SavesTheAppointment_AndClosesTheDialog()
+        {
+            AppointmentDialog2007 dialog = this.Open();
+            Application.DoEvents();
+            Find<UltraTextEditor>(dialog, "txtSubject").Text = "Team meeting";
+
+            ShownItem(dialog, Toolbars(dialog).Tools["Event_Actions_Save"].SharedProps.Caption).PerformClick();
+
+            Assert.True(dialog.IsDisposed);
+            Assert.Equal("Team meeting", this.appointment.Subject);
+        }
+
+        [Fact]
+        public void PickingAStartTime_MovesTheEndAfterIt_AndSaveKeepsThatEnd()
+        {
+            AppointmentDialog2007 dialog = this.Open();
+            UltraComboEditor start = Find<UltraComboEditor>(dialog, "cboStartTime");
+            UltraComboEditor end = Find<UltraComboEditor>(dialog, "cboEndTime");
+            string format = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortTimePattern.Replace("ss", "");
+
+            // Picked from the list: the end list is made again from 14:00, and its second item (14:30) is the end.
+            start.SelectedIndex = start.FindString(DateTime.Today.AddHours(14).ToString(format));
+            Assert.Equal(DateTime.Today.AddHours(14.5).ToString(format), end.Text);
+
+            Click(dialog, "Event_Actions_Save");
+            Assert.Equal(DateTime.Today.AddHours(14), this.appointment.StartDateTime);
+            Assert.Equal(DateTime.Today.AddHours(14.5), this.appointment.EndDateTime);
+        }
+
         [Fact]
         public void SchedulingView_ListsTheCalendarsAppointments()
         {

@@ -120,6 +120,51 @@ namespace InfragisticsWinUltraWinScheduleS008.Tests
             Assert.True(e.ClearSelectedAppointments);
         }
 
+        private static void Mouse(Control control, string method, int x, int y)
+        {
+            typeof(Control).GetMethod(method, BindingFlags.Instance | BindingFlags.NonPublic).Invoke(control, new object[] { new MouseEventArgs(MouseButtons.Left, 1, x, y, 0) });
+        }
+
+        private static void Drag(Control control, int x, int y, int toY)
+        {
+            Mouse(control, "OnMouseDown", x, y);
+            Mouse(control, "OnMouseMove", x, (y + toY) / 2);
+            Mouse(control, "OnMouseMove", x, toY);
+            Mouse(control, "OnMouseUp", x, toY);
+        }
+
+        [Fact]
+        public void ClickingADate_ShowsItInTheDayAndWeekViews_WhereDraggingMovesAndResizesAnAppointment()
+        {
+            UltraMonthViewMulti months = this.Find<UltraMonthViewMulti>("monthViewMulti");
+            UltraDayView dayView = this.Find<UltraDayView>("dayView");
+            DateTime date = new DateTime(DateTime.Today.Year, DateTime.Today.Month, 10);
+            Func<Infragistics.Win.UIElement, System.Collections.Generic.IEnumerable<Infragistics.Win.UIElement>> all = null;
+            all = e => { e.VerifyChildElements(); return e.ChildElements.Cast<Infragistics.Win.UIElement>().SelectMany(c => new[] { c }.Concat(all(c))); };
+            var day = all(months.UIElement).OfType<Infragistics.Win.UltraWinSchedule.MonthViewMulti.DayUIElement>().First(d => d.Date == date && !d.IsTrailingDay);
+            Mouse(months, "OnMouseDown", day.Rect.X + day.Rect.Width / 2, day.Rect.Y + day.Rect.Height / 2);
+            Assert.Equal(date, dayView.VisibleDays[0].Date);
+            Assert.Equal(dayView.CalendarInfo.GetDateForFirstDayOfWeek(date), this.Find<UltraWeekView>("weekView").FirstVisibleDay.Date);
+
+            // 7:00 to 8:00 in the first owner's column (slot rows 18 pixels high).
+            Func<DateTime, int> top = time => Enumerable.Range(0, dayView.Height).First(y => dayView.DateTimeFromPoint(new System.Drawing.Point(58, y)) == time);
+            Appointment appointment = dayView.CalendarInfo.Appointments.Add(date.AddHours(7), date.AddHours(8), "Stand-up");
+            appointment.OwnerKey = "OneCalendar";
+            var phases = new System.Collections.Generic.List<AppointmentDragPhase>();
+            dayView.AppointmentsDragging += (s, e) => phases.Add(e.Phase);
+            this.Find<CheckBox>("chkEnterEditMode").Checked = true;
+            Drag(dayView, 58, top(date.AddHours(7)) + 10, top(date.AddHours(7)) + 46);
+            Assert.Equal(date.AddHours(8), appointment.StartDateTime);
+            Assert.Equal(date.AddHours(9), appointment.EndDateTime);
+            Assert.Equal(new[] { AppointmentDragPhase.Beginning, AppointmentDragPhase.Moving, AppointmentDragPhase.Ending }, phases.Distinct().ToArray());
+
+            // Its bottom edge resizes it; the resized handler asks for the subject to be edited in place.
+            Drag(dayView, 58, top(date.AddHours(9)) - 2, top(date.AddHours(9)) + 34);
+            Assert.Equal(date.AddHours(8), appointment.StartDateTime);
+            Assert.Equal(date.AddHours(10), appointment.EndDateTime);
+            Assert.Equal("Stand-up", dayView.Controls.OfType<TextBox>().Single().Text);
+        }
+
         [Fact]
         public void DroppingOnTheList_ShowsTheDraggedAppointmentsWithTheirValues()
         {

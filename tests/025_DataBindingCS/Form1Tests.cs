@@ -102,6 +102,20 @@ namespace DataBindingCS.Tests
         }
 
         [Fact]
+        public void TypingANameInTheOwnersAddRow_AddsAnOwner()
+        {
+            UltraGrid owners = this.Field<UltraGrid>("OwnersGrid");
+            DataTable table = this.Field<DataSet>("scheduleData").Tables["Owners"];
+            int count = table.Rows.Count;
+            Rectangle cell = owners.Rows.TemplateAddRow.Cells["Name"].GetUIElement(null, null).Rect;
+            typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(owners, new object[] { new MouseEventArgs(MouseButtons.Left, 1, cell.X + 5, cell.Y + 5, 0) });
+            owners.Controls.OfType<TextBox>().Single().Text = "Neu";
+            owners.PerformAction(UltraGridAction.ExitEditMode);
+            Assert.Equal(count + 1, table.Rows.Count);
+            Assert.Equal("Neu", table.Rows[count]["Name"]);
+        }
+
+        [Fact]
         public void ActivatingAnAppointmentRow_SelectsItsAppointment()
         {
             this.Appointments.ActiveRow = this.Appointments.Rows[120];

@@ -100,6 +100,10 @@ namespace File_Editor_CS.Tests
             ToolBase tool = this.board.WhiteBoardUltraToolbarsManager.Tools["Line Thickness"];
             Assert.Equal("Line Thickness 5", tool.SharedProps.Caption);
             Assert.Equal(5, tool.SharedProps.Tag);
+            // The new caption reaches the toolbar strip.
+            Application.DoEvents();
+            Assert.Contains("Line Thickness 5", this.board.Controls.OfType<UltraToolbarsDockArea>().SelectMany(d => d.Controls.OfType<MenuStrip>())
+                .SelectMany(m => m.Items.Cast<ToolStripItem>()).Select(i => i.Text));
 
             this.Stroke(MouseButtons.Left, new Point(10, 50), new Point(80, 50));
 

@@ -64,4 +64,20 @@ Public Class Form1Tests
         Assert.Equal(New String() {"ultraPanel4"}, ShownPanels())
     End Sub
 
+    <Fact>
+    Public Sub Panels_LayTheirButtonsOutByInsetsAnchorsAndWeights()
+        Dim b = Function(n As Integer) Find(Of Control)("ultraButton" & n)
+        ' Insets: button 3 sits 10 pixels right of button 1's column and 15 below its row.
+        Assert.Equal(b(1).Left + 10, b(3).Left)
+        Assert.Equal(b(1).Bottom + 15, b(3).Top)
+        ' Anchor: the nine buttons lie apart from each other.
+        ClickItem(1)
+        Dim anchored = New Integer() {5, 6, 15, 16, 17, 18, 19, 20, 21}.Select(b).ToList()
+        Assert.All(anchored, Sub(x) Assert.Equal(1, anchored.Where(Function(y) y.Bounds.IntersectsWith(x.Bounds)).Count()))
+        ' Weight: column 0 (weight 20) gains twice what column 1 (weight 10) gains; column 2 (no weight) keeps its preferred 75.
+        ClickItem(3)
+        Assert.Equal(2.0, (b(9).Width - 101) / (b(10).Width - 231), 1)
+        Assert.Equal(75, b(11).Width)
+    End Sub
+
 End Class

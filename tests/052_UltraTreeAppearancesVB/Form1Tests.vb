@@ -155,4 +155,23 @@ Public Class Form1Tests
         Assert.Equal(CheckState.Unchecked, HotTrackingBox("Nodes Collection").CheckedState)
     End Sub
 
+    <Fact>
+    Public Sub EditingAnAppearanceInItsEditor_RedrawsTheDisplayTreeInTheNewColour()
+        form.DisplayTreeContextMenu.MenuItems(5).MenuItems(0).PerformClick()
+        Dim editor = OpenEditor()
+        Application.DoEvents()
+        Dim painted = 0
+        AddHandler form.DisplayTree.Paint, Sub(sender, e) painted += 1
+
+        ComponentModel.TypeDescriptor.GetProperties(editor.PropertyGrid1.SelectedObject)("BackColor").SetValue(editor.PropertyGrid1.SelectedObject, Color.Red)
+        Application.DoEvents()
+
+        Assert.True(painted > 0)
+        Using bmp As New Bitmap(form.DisplayTree.Width, form.DisplayTree.Height)
+            form.DisplayTree.DrawToBitmap(bmp, New Rectangle(Point.Empty, bmp.Size))
+            Dim centre = Middle(form.DisplayTree.Nodes(0))
+            Assert.Contains(Color.Red.ToArgb(), Enumerable.Range(0, bmp.Width).Select(Function(x) bmp.GetPixel(x, centre.Y).ToArgb()))
+        End Using
+    End Sub
+
 End Class

@@ -131,6 +131,8 @@ namespace DocumentExporterGalleryCS.Tests
 			string file;
 			Press("Sections_Click", out file);
 			Assert.Contains("Page 2 of ", Texts(file));
+			// The decoration on pages 2 and 3 shows the number of its page.
+			Assert.Contains("DecorationPage3", Texts(file));
 		}
 
 		[Fact]

@@ -197,6 +197,23 @@ Public Class MainTests
     Public Sub Text()
         AssertWrites("TextButton_Click", Res.Text_LeftAligned, Res.Text_Justified)
     End Sub
+    ''' <summary>The Lorem paragraphs of the text, grid and table reports are wrapped into lines, and no page holds only its number.</summary>
+    <Fact>
+    Public Sub ReportsWrapTheirTextAndFillEveryPage()
+        For Each handler As String In {"TextButton_Click", "Grid_Click", "Table_Click"}
+            Dim file As String = Press(handler)
+            Using document As PdfDocument = PdfReader.Open(file, PdfDocumentOpenMode.Import)
+                For Each page As PdfPage In document.Pages
+                    Dim written As New System.Text.StringBuilder()
+                    Collect(ContentReader.ReadContent(page), written)
+                    Dim lines As String() = written.ToString().Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+                    Assert.Contains(lines, Function(l) Not l.StartsWith("Page "))
+                    Assert.DoesNotContain(lines, Function(l) l.Contains(Res.Shared_LoremIpsum1.Trim()))
+                Next
+            End Using
+            Assert.Contains("commodo consequat.", Texts(file))
+        Next
+    End Sub
     <Fact>
     Public Sub Tree()
         AssertWrites("Tree_Click", Res.Tree_Root)

@@ -17,23 +17,56 @@ Public Class FrmBalanceSheetTests
     End Function
 
     <Fact>
-    Public Sub Load_GivesTheGridAndTheTotalsTheirFormulas()
+    Public Sub Load_ComputesTheBalancesAndTotals_AndAChangeRecomputesThem()
+        Dim culture = Thread.CurrentThread.CurrentCulture
         Dim form As New frmBalanceSheet()
         Try
+            Thread.CurrentThread.CurrentCulture = CultureInfo.GetCultureInfo("en-US")
             form.Show()
             Application.DoEvents()
-            Dim band = form.ugBalanceSheet.DisplayLayout.Bands(0)
-            Assert.Equal(10, form.ugBalanceSheet.Rows.Count)
-            Assert.Equal("IF( IsError( [Balance(-1)]), [//StartingBalance], [Balance(-1)]) + [Received] - [Payment]", band.Columns("Balance").Formula)
-            Assert.Equal("c", band.Columns("Received").Format)
-            Dim starting = form.ultraCalcManager1.GetCalcSettings(form.uceStartingBalance)
-            Assert.Equal("StartingBalance", starting.Alias)
-            Assert.Equal("Value", starting.PropertyName)
-            Dim receivable = form.ultraCalcManager1.GetCalcSettings(form.ulReceivable)
-            Assert.Equal("sum( [//ugBalanceSheet/Band 0/Received] )", receivable.Formula)
-            Assert.Equal("Text", receivable.PropertyName)
-            Assert.Equal("[//StartingBalance] + (  [//Receivable] -  [//Payable] )", form.ultraCalcManager1.GetCalcSettings(form.ulCurrentBalance).Formula)
+            Dim rows = form.ugBalanceSheet.Rows
+            Assert.Equal(3295D, CDec(rows(0).Cells("Balance").Value))
+            Assert.Equal(3367D, CDec(rows(9).Cells("Balance").Value))
+            Assert.Equal("$4,926.00", form.ulReceivable.Text)
+            Assert.Equal("$4,559.00", form.ulPayable.Text)
+            Assert.Equal("$3,367.00", form.ulCurrentBalance.Text)
+
+            rows(0).Cells("Received").Value = 600D
+            form.uceStartingBalance.Value = 1000D
+            Assert.Equal(1395D, CDec(rows(0).Cells("Balance").Value))
+            Assert.Equal(1467D, CDec(rows(9).Cells("Balance").Value))
+            Assert.Equal("$5,026.00", form.ulReceivable.Text)
+            Assert.Equal("$1,467.00", form.ulCurrentBalance.Text)
         Finally
+            Thread.CurrentThread.CurrentCulture = culture
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FormulaReferences_OtherRows_WholeColumns_NamedValues_AndManualFrequency()
+        Dim culture = Thread.CurrentThread.CurrentCulture
+        Dim form As New frmBalanceSheet()
+        Try
+            Thread.CurrentThread.CurrentCulture = CultureInfo.GetCultureInfo("en-US")
+            form.Show()
+            Dim rows = form.ugBalanceSheet.Rows
+            ' [Key(1)] is the row below (#REF! past the last row, which IsError detects); [Key(*)] the whole column.
+            form.ugBalanceSheet.DisplayLayout.Bands(0).Columns("Balance").Formula = "IF(IsError([Received(1)]), -1, [Received(1)]) + sum([Payment(*)])"
+            Assert.Equal(498D + 4559D, CDec(rows(0).Cells("Balance").Value))
+            Assert.Equal(-1D + 4559D, CDec(rows(9).Cells("Balance").Value))
+
+            ' A control's formula reads a grid column ([//grid/band/column(*)]) and a named value; Manual waits for ReCalc.
+            form.ultraCalcManager1.NamedReferences.Add("Rate", "2")
+            form.ultraCalcManager1.CalcFrequency = CalcFrequency.Manual
+            form.ultraCalcManager1.GetCalcSettings(form.ulPayable).Formula = "max( [//ugBalanceSheet/Band 0/Payment(*)] ) * [//Rate]"
+            rows(0).Cells("Payment").Value = 2000D
+            Assert.Equal("$4,559.00", form.ulPayable.Text)
+            form.ultraCalcManager1.ReCalc()
+            Assert.Equal("$4,000.00", form.ulPayable.Text)
+            Assert.Equal(498D + 6354D, CDec(rows(0).Cells("Balance").Value))
+        Finally
+            Thread.CurrentThread.CurrentCulture = culture
             form.Close()
         End Try
     End Sub

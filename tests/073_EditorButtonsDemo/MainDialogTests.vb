@@ -78,6 +78,14 @@ Public Class MainDialogTests
         If fontEditor.ValueList.ItemCount > 1 Then
             spin.PerformClick(SpinButtonItem.Next)
             Assert.Equal(1, fontEditor.ValueList.SelectedItemIndex)
+            Assert.Equal(fontEditor.ValueList.GetText(1), editor.Text)
+            ' The editor shows the spin button as arrows: the up arrow steps on to the next font.
+            Dim made = editor.Handle
+            Dim index = fontEditor.ValueList.SelectedItemIndex
+            Dim upArrow = editor.Controls.OfType(Of Button)().Single(Function(b) b.Text = "▲")
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(upArrow, {EventArgs.Empty})
+            Assert.Equal(index + 1, fontEditor.ValueList.SelectedItemIndex)
+            Assert.Equal(fontEditor.ValueList.GetText(index + 1), editor.Text)
         End If
     End Sub
 

@@ -77,4 +77,66 @@ Public Class FormTreeFilterSamplesTests
         Assert.Throws(Of ArgumentException)(Function() New CustomColorNodeTextDrawFilter({" "c}, New Color() {}))
     End Sub
 
+    ' The tree as drawn.
+    Private Shared Function Pixels(tree As UltraTree) As Drawing.Bitmap
+        Dim bmp As New Drawing.Bitmap(tree.Width, tree.Height)
+        tree.DrawToBitmap(bmp, New Rectangle(0, 0, tree.Width, tree.Height))
+        Return bmp
+    End Function
+
+    Private Shared Function Has(bmp As Drawing.Bitmap, test As Func(Of Color, Boolean)) As Boolean
+        For x = 0 To bmp.Width - 1
+            For y = 0 To bmp.Height - 1
+                If test(bmp.GetPixel(x, y)) Then Return True
+            Next
+        Next
+        Return False
+    End Function
+
+    <Fact>
+    Public Sub DrawFilters_ColourTheNodeWords_AndLeaveOutTheFocusRectangle()
+        Using form = ShowForm()
+            Dim basic = F(Of UltraTree)(form, "treeDrawBasic")
+            Assert.False(Has(Pixels(basic), Function(c) c.R > 200 AndAlso c.G < 80))
+            F(Of CheckBox)(form, "checkBoxCustomColorNodeTextDrawFilter").Checked = True
+            Assert.True(Has(Pixels(basic), Function(c) c.R > 200 AndAlso c.G < 80))
+
+            Dim tabs = F(Of UltraTabControl)(form, "tabControlDraw")
+            tabs.SelectedTab = tabs.Tabs("drawRemoveFocusRect")
+            Dim tree = F(Of UltraTree)(form, "treeRemoveFocusRect")
+            tree.Focus()
+            tree.ActiveNode = tree.Nodes(0)
+            Dim withFocus = Pixels(tree)
+            F(Of CheckBox)(form, "checkBoxRemoveFocusRect").Checked = True
+            Dim withoutFocus = Pixels(tree)
+            Dim differs = False
+            For x = 0 To tree.Width - 1
+                For y = 0 To 30
+                    differs = differs OrElse withFocus.GetPixel(x, y) <> withoutFocus.GetPixel(x, y)
+                Next
+            Next
+            Assert.True(differs)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CreationFilters_TakeOutTheScrollBar_AndIndentChildNodesLess()
+        Using form = ShowForm()
+            Dim tabs = F(Of UltraTabControl)(form, "tabControlCreation")
+            tabs.SelectedTab = tabs.Tabs("creationBasic")
+            Dim basic = F(Of UltraTree)(form, "treeCreationBasic")
+            Assert.NotNull(basic.UIElement.GetDescendant(GetType(VerticalScrollbarUIElement)))
+            F(Of CheckBox)(form, "checkBoxNoVerticalScrollbarCreationFilter").Checked = True
+            Assert.Null(basic.UIElement.GetDescendant(GetType(VerticalScrollbarUIElement)))
+
+            tabs.SelectedTab = tabs.Tabs("creationSmallIndent")
+            Dim tree = F(Of UltraTree)(form, "treeCreationSmallIndent")
+            Dim child = tree.Nodes(0).Nodes(0).Nodes(0)
+            Dim leftOf = Function() DirectCast(tree.UIElement.GetDescendant(GetType(NodeClientAreaUIElement)).ChildElements.First(Function(e) e.GetContext(GetType(UltraTreeNode), False) Is child).ChildElements(1), NodeSelectableAreaUIElement).Rect.Left
+            Dim wide = leftOf()
+            F(Of CheckBox)(form, "checkBoxSmallIndentCreationFilter").Checked = True
+            Assert.Equal(wide - 2 * (tree.Indent - SmallIndentCreationFilter.SmallIndent), leftOf())
+        End Using
+    End Sub
+
 End Class

@@ -44,6 +44,7 @@ Public Class FormTests
                 Dim button = Field(Of UltraButton)(form, "btnValidate")
                 Assert.True(button.Enabled)
                 Field(Of TextBox)(form, "textBox1").Text = "filled"
+                Field(Of TextBox)(form, "txtNotificationMessageBox").Text = "filled"
                 button.PerformClick()
                 Dim failed = errors.Select(Function(e) e.Control.Name).ToList()
                 Assert.Contains("ultraTextEditor1", failed)
@@ -77,6 +78,26 @@ Public Class FormTests
                 Assert.Equal("uccDate", dateError.Control.Name)
                 Assert.Equal(String.Format("Date must be between '{0}' and '{1}'", minDate.ToShortDateString(), New Date(2008, 4, 30).ToShortDateString()),
                              dateError.NotificationSettings.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LeavingAnEmptyRequiredEditor_ShowsTheErrorAppearance_AndKeepsTheFocus()
+        Run(Sub(form, validator, errors)
+                Field(Of UltraCheckEditor)(form, "chkErrorAppearance").Checked = True
+                Dim editor = Field(Of UltraTextEditor)(form, "ultraTextEditor1")
+                Dim box = Field(Of TextBox)(form, "textBox1")
+                box.Text = "filled"
+                Field(Of TextBox)(form, "txtNotificationMessageBox").Text = "filled"
+                editor.Focus()
+                box.Focus()
+                Assert.True(editor.Focused)
+                Assert.Equal("ultraTextEditor1", errors.First().Control.Name)
+                Assert.Equal(Color.Red, editor.BackColor)
+                editor.Text = "filled"
+                box.Focus()
+                Assert.True(box.Focused)
+                Assert.NotEqual(Color.Red, editor.BackColor)
             End Sub)
     End Sub
 

@@ -2,9 +2,8 @@ Imports System.Reflection
 Imports Office2010_Style_AppStyling
 Imports Xunit
 
-' The form's Load reads the Employees table of NWind.mdb through OleDb, which Mono does not
-' implement (and an OleDb connection made there fails again when it is finalized), so these tests
-' drive the form without showing it.
+' The form's Load reads the Employees table from the data file that App.config's NWindDataFile
+' names (Mono has no OleDb for NWind.mdb); the other tests drive the form without showing it.
 Public Class Form1Tests
 
     <Fact>
@@ -34,6 +33,19 @@ Public Class Form1Tests
             Assert.False(form.UltraCheckEditor1.Checked)
         Finally
             form.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Load_ShowsTheEmployeesOfTheDataFileInTheGrid()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Assert.Equal(9, form.UltraGrid1.Rows.Count)
+            Assert.Equal("Davolio", form.UltraGrid1.Rows(0).Cells("LastName").Value)
+        Finally
+            form.Close()
         End Try
     End Sub
 

@@ -90,6 +90,28 @@ namespace AutoSuggestWithHighlight.Tests
         }
 
         [Fact]
+        public void Typing_SuggestsTheMonthsThatContainTheText_AndAppendsWithStartsWith()
+        {
+            UltraComboEditor editor = this.Find<UltraComboEditor>("ultraComboEditor1");
+            Action<string> type = text =>
+            {
+                foreach (char c in text)
+                    typeof(Control).GetMethod("OnKeyPress", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(editor, new object[] { new KeyPressEventArgs(c) });
+            };
+            editor.Focus();
+            type("ber");
+            Assert.Equal("ber", editor.Text);
+            ListBox suggestions = this.form.Controls.OfType<ListBox>().Single(l => l.Visible);
+            Assert.Equal(new[] { "September", "October", "November", "December" }, suggestions.Items.Cast<string>());
+            this.Find<UltraOptionSet>("optionAutoSuggestFilter").CheckedIndex = 1;
+            editor.Text = string.Empty;
+            type("ju");
+            Assert.Equal("June", editor.Text);
+            Assert.Equal(6, editor.Value);
+            Assert.Equal(new[] { "June", "July" }, suggestions.Items.Cast<string>());
+        }
+
+        [Fact]
         public void ColorPickers_ColourTheHighlight()
         {
             this.Find<UltraColorPicker>("ucpForeground").Color = Color.Red;

@@ -12,7 +12,7 @@ Public Class Form1Tests
         Return DirectCast(form.Controls.Find(name, True)(0), T)
     End Function
 
-    ' The grid raises CellChange while the user edits a cell; the stand-in grid has no cell editing.
+    ' Raises CellChange as the grid does while the user edits a cell.
     Private Shared Sub RaiseCellChange(grid As UltraGrid, cell As UltraGridCell)
         Dim handler = DirectCast(GetType(UltraGrid).GetField("CellChange", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(grid), [Delegate])
         handler.DynamicInvoke(grid, New CellEventArgs(cell))
@@ -35,28 +35,56 @@ Public Class Form1Tests
             ' Dairy: 60 - (4*5 + 3*15 + 2*2 + 6*1) = -15, shown red.
             Assert.Equal(-15D, CDec(Find(Of UltraCurrencyEditor)(form, "dairyAvailableBudget").Value))
             Assert.Equal(Color.Red, Find(Of UltraCurrencyEditor)(form, "dairyAvailableBudget").Appearance.ForeColor)
+            Assert.Equal(Color.Red, Find(Of UltraCurrencyEditor)(form, "dairyAvailableBudget").ForeColor)
             Assert.Equal("Meat", grid.Rows(0).Cells(2).Text)
+            Assert.Equal(4D.ToString("c"), grid.Rows(0).Cells(1).Text)
             Assert.Equal("Price", grid.DisplayLayout.Bands(0).Columns(1).Header.Caption)
         Finally
             form.Close()
         End Try
     End Sub
 
+    ' A left press on the cell, as the mouse gives it.
+    Private Shared Sub ClickCell(grid As UltraGrid, cell As UltraGridCell)
+        Dim r = cell.GetUIElement(Nothing, Nothing).Rect
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)})
+    End Sub
+
     <Fact>
-    Public Sub CheckingAutoOrder_OrdersUpToPar()
+    Public Sub ClickingAutoOrder_ChecksIt_AndOrdersUpToPar()
         Dim form As New Form1()
         Try
             form.Show()
             Application.DoEvents()
             Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
             Dim chicken = grid.Rows(1)
-            chicken.Cells(5).Column.Editor.Value = True
-            RaiseCellChange(grid, chicken.Cells(5))
+            ClickCell(grid, chicken.Cells(5))
+            Assert.True(CBool(chicken.Cells(5).Value))
             Assert.Equal(6D, CDec(chicken.Cells(6).Value))
             ' Committing the row updates the budgets: meat 48 - 12*6 = -24.
             chicken.Update()
             Assert.Equal(-24D, CDec(Find(Of UltraCurrencyEditor)(form, "meatAvailableBudget").Value))
             Assert.Equal(Color.Red, Find(Of UltraCurrencyEditor)(form, "meatAvailableBudget").Appearance.ForeColor)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TypingACount_OrdersUpToPar_AndLeavingTheRowUpdatesTheBudget()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
+            Dim ribs = grid.Rows(3)
+            ClickCell(grid, ribs.Cells(4))
+            grid.Controls.OfType(Of TextBox)().Single().Text = "3"
+            grid.PerformAction(UltraGridAction.ExitEditMode)
+            ' Ribs: par 18, count 3: 15 ordered; meat 48 - 12 * (15 - 6) = -60 once another row is active.
+            Assert.Equal(15D, CDec(ribs.Cells(6).Value))
+            ClickCell(grid, grid.Rows(0).Cells(0))
+            Assert.Equal(-60D, CDec(Find(Of UltraCurrencyEditor)(form, "meatAvailableBudget").Value))
         Finally
             form.Close()
         End Try

@@ -3,9 +3,9 @@ Imports Infragistics.Win.UltraWinTree
 Imports UltraTree_DataBinding_VB
 Imports Xunit
 
-' The form's Load reads UltraGrid.mdb through OleDb, which Mono does not implement (an OleDb
-' connection made there also fails when it is finalized). These tests put tables of the same
-' shape into the form's data set and run the rest of Load: InitializeUI and the tree's binding.
+' The form's Load reads UltraGrid.mdb's tables from the data file that App.config's
+' UltraGridDataFile names (Mono has no OleDb). The other tests put tables of the same shape into
+' the form's data set and run the rest of Load: InitializeUI and the tree's binding.
 Public Class Form1Tests
 
     Private Shared Function LoadedForm() As Form1
@@ -109,6 +109,21 @@ Public Class Form1Tests
             form.chkAutoFitColumns.Checked = False
             Assert.Equal(AutoFitColumns.Default, form.ultraTree1.ColumnSettings.AutoFitColumns)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub Load_ShowsTheCustomersOfTheDataFile_WithTheirInvoices()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Assert.Equal(3, form.ultraTree1.Nodes.Count)
+            Assert.Equal("Baker", form.ultraTree1.Nodes(0).Cells("LastName").Value)
+            Assert.Equal(2, form.ultraTree1.Nodes(0).Nodes.Count)
+            Assert.Equal(149.97D, form.ultraTree1.Nodes(0).Nodes(0).Cells("Total").Value)
+        Finally
+            form.Close()
+        End Try
     End Sub
 
 End Class

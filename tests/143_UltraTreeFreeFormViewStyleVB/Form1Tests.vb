@@ -3,9 +3,9 @@ Imports Infragistics.Win.UltraWinTree
 Imports UltraTree_FreeForm_ViewStyle_VB
 Imports Xunit
 
-' The form's Load reads UltraGrid.mdb through OleDb, which Mono does not implement (an OleDb
-' connection made there also fails when it is finalized), so these tests run Load's other steps
-' on a form that is not shown; the patient tests give the form tables of the database's shape.
+' The form's Load reads UltraGrid.mdb's tables from the data file that App.config's
+' UltraGridDataFile names (Mono has no OleDb); the other tests run Load's steps on a form that is
+' not shown, the patient tests with tables of the database's shape.
 Public Class Form1Tests
 
     Private Shared Sub Run(form As Form1, method As String)
@@ -81,6 +81,19 @@ Public Class Form1Tests
             Assert.Equal("General", form.uddHospitals.GetText(CObj("4"), -1))
             Assert.True(patient.Expanded)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub Load_ShowsThePatientsOfTheDataFile()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Assert.Equal(4, form.treePatients.Nodes.Count)
+            Assert.Equal(3, DirectCast(form.uddHospitals.DataSource, DataTable).Rows.Count)
+        Finally
+            form.Close()
+        End Try
     End Sub
 
 End Class

@@ -84,4 +84,31 @@ Public Class ActivityIndicatorTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Animation_MovesTheMarkerAndShowsTheRunningOrStoppedText()
+        Run(Sub(form, indicator)
+                form.UltraTextEditor_TextNotInProgress.Text = "Idle"
+                Dim first = Snap(indicator)
+                Dim until = DateTime.Now.AddMilliseconds(400)
+                While DateTime.Now < until
+                    Application.DoEvents()
+                End While
+                Assert.NotEqual(first, Snap(indicator))
+                form.chkAnimationEnabled.Checked = False
+                Assert.Equal("Idle", indicator.Text)
+                Assert.Equal(Snap(indicator), Snap(indicator))
+            End Sub)
+    End Sub
+
+    Private Shared Function Snap(c As Control) As String
+        Using bmp As New Drawing.Bitmap(c.Width, c.Height)
+            c.DrawToBitmap(bmp, New Drawing.Rectangle(0, 0, c.Width, c.Height))
+            Dim sb As New Text.StringBuilder()
+            For x = 0 To c.Width - 1 Step 4
+                sb.Append(bmp.GetPixel(x, c.Height \ 2).ToArgb()).Append(","c)
+            Next
+            Return sb.ToString()
+        End Using
+    End Function
+
 End Class

@@ -117,6 +117,36 @@ Public Class LogicalDayTests
     End Sub
 
     <Fact>
+    Public Sub DoubleClickingASlotBeforeTheLogicalDay_SavesTheNewAppointmentMovedIntoIt()
+        Run(Sub(form)
+                GetType(frmMain).GetField("displayMessage", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(form, False)
+                Dim view = form.ultraDayView1
+                ' The dialog opens modally: a timer types the subject and clicks Save and Close.
+                Dim saver As New System.Windows.Forms.Timer With {.Interval = 50}
+                AddHandler saver.Tick, Sub()
+                                           For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                               If open.Controls.ContainsKey("save") Then
+                                                   open.Controls("subject").Text = "Early call"
+                                                   CType(open.Controls("save"), Button).PerformClick()
+                                               End If
+                                           Next
+                                       End Sub
+                saver.Start()
+                Try
+                    ' A double click on the first slot row (before the logical day).
+                    Dim e As New MouseEventArgs(MouseButtons.Left, 2, 60, 25, 0)
+                    GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(view, New Object() {e})
+                    GetType(Control).GetMethod("OnMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(view, New Object() {e})
+                Finally
+                    saver.Dispose()
+                End Try
+                Dim saved = form.ultraCalendarInfo1.Appointments.Cast(Of Appointment)().Single(Function(a) a.Subject = "Early call")
+                Assert.Equal(DateTime.Today.AddHours(9), saved.StartDateTime)
+                Assert.Equal(DateTime.Today.AddHours(17), saved.EndDateTime)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Options_OkIsEnabledOnlyAfterAChangeAndTheMessageBoxFollowsItsCheckBox()
         Dim options As New frmOptions()
         Try

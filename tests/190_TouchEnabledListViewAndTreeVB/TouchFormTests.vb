@@ -82,4 +82,23 @@ Public Class TouchFormTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub OptionButtonNodes_AClickChecksTheNodeAndClearsItsSiblings()
+        Run(Sub(form)
+                Dim tree = form.UltraTree1
+                Dim tabs = Find(Of Infragistics.Win.UltraWinTabControl.UltraTabControl)(form, "UltraTabControl1")
+                tabs.SelectedTab = tabs.Tabs(1)
+                Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(form, "UltraComboEditor_UltraTreeNodeStyle").SelectedIndex = NodeStyle.OptionButton
+                Dim boxes = tree.UIElement.GetDescendant(GetType(NodeClientAreaUIElement)).ChildElements.Select(Function(line) line.ChildElements(0).ChildElements.Last()).ToList()
+                Dim press = Sub(i As Integer)
+                                Dim box = boxes(i).Rect
+                                GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(tree, New Object() {New MouseEventArgs(MouseButtons.Left, 1, box.X + 6, box.Y + 6, 0)})
+                            End Sub
+                press(0)
+                press(1)
+                Assert.Equal(CheckState.Unchecked, tree.Nodes(0).CheckedState)
+                Assert.Equal(CheckState.Checked, tree.Nodes(1).CheckedState)
+            End Sub)
+    End Sub
+
 End Class

@@ -87,4 +87,40 @@ Public Class FeatureControlPanelTests
         Assert.Equal(DefaultableBoolean.True, Tree.Override.Multiline)
     End Sub
 
+    <Fact>
+    Public Sub SavedLayout_KeepsTheTreesAndLevelsOverrides_AndLoadingPutsThemBack()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "tree201_" & Guid.NewGuid().ToString("N") & ".xml")
+        Try
+            UsePanel(NewFeatureType.MultilineNodes,
+                     Sub(panel) Find(Of CheckBox)(panel, "chkMultiline").CheckState = CheckState.Checked)
+            Tree.NodeLevelOverrides(1).MaxLabelWidth = 90
+            Tree.NodeLevelOverrides(2).NodeSpacingAfter = 5
+            Dim tall = Tree.Nodes(0).Bounds.Height
+            Tree.SaveAsXml(file)
+
+            UsePanel(NewFeatureType.MultilineNodes,
+                     Sub(panel) Find(Of CheckBox)(panel, "chkMultiline").CheckState = CheckState.Unchecked)
+            Tree.NodeLevelOverrides(1).MaxLabelWidth = 0
+            Tree.GetNodeFromPoint(0, 0)
+            Assert.True(Tree.Nodes(0).Bounds.Height < tall)
+
+            Tree.LoadFromXml(file)
+            Tree.GetNodeFromPoint(0, 0)
+            Assert.Equal(DefaultableBoolean.True, Tree.Override.Multiline)
+            Assert.Equal(90, Tree.NodeLevelOverrides(1).MaxLabelWidth)
+            Assert.Equal(5, Tree.NodeLevelOverrides(2).NodeSpacingAfter)
+            Assert.Equal(tall, Tree.Nodes(0).Bounds.Height)
+        Finally
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SingleLineNodes_DrawAllTheirLinesOnOneLine_AndTheDescriptionFillsItsBox()
+        Dim label = Tree.UIElement.GetDescendant(GetType(NodeTextUIElement))
+        Assert.True(label.Rect.Width > TextRenderer.MeasureText("Root node 1 Line 2 Line 3", Tree.Font).Width - 8)
+        Dim box = Find(Of TextBox)(main, "textBox1")
+        Assert.True(box.Height > box.Parent.DisplayRectangle.Height - 10)
+    End Sub
+
 End Class

@@ -62,6 +62,22 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub Panes_SitBesideTheProcessList_AndTheThreadsTabShowsTheThreads()
+        Dim bounds = Function(c As Control) form.RectangleToClient(c.RectangleToScreen(c.ClientRectangle))
+        Dim processes = Find(Of ListView)("lvProcesses")
+        Dim grid = Find(Of PropertyGrid)("propertyGrid1")
+        Dim modules = Find(Of ListView)("lvModules")
+        Dim threads = Find(Of ListView)("lvThreads")
+        Assert.True(grid.Visible AndAlso modules.Visible AndAlso Not threads.Visible)
+        Assert.True(bounds(grid).Left >= bounds(processes).Right)
+        Assert.True(bounds(modules).Top >= bounds(processes).Bottom)
+        ' The modules and threads panes are tabs along the bottom area's foot: a click on the second shows the threads.
+        Dim area = form.WindowDockingArea2
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(area, {New MouseEventArgs(MouseButtons.Left, 1, area.Width * 3 \ 4, area.Height - 8, 0)})
+        Assert.True(threads.Visible AndAlso Not modules.Visible)
+    End Sub
+
+    <Fact>
     Public Sub FormatToolbar_SetsFontStyleAndSize()
         Dim manager = form.ultraToolbarsManager1
         Click("Bold")

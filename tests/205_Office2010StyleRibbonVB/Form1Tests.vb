@@ -12,6 +12,16 @@ Public Class Form1Tests
         Return form
     End Function
 
+    ''' <summary>The item showing the text on the ribbon's strips (its tabs, groups and quick access toolbar), Nothing if none.</summary>
+    Private Shared Function ShownItem(root As Control, text As String) As ToolStripItem
+        For Each child As Control In root.Controls
+            Dim strip = TryCast(child, ToolStrip)
+            Dim item = If(strip IsNot Nothing, strip.Items.Cast(Of ToolStripItem)().FirstOrDefault(Function(i) i.Text = text), ShownItem(child, text))
+            If item IsNot Nothing Then Return item
+        Next
+        Return Nothing
+    End Function
+
     <Fact>
     Public Sub Load_BuildsTheRibbonMenusAndQuickAccessToolbar()
         Dim form = Shown()
@@ -92,10 +102,20 @@ Public Class Form1Tests
     Public Sub MinimizeCheckBox_MinimizesAndRestoresTheRibbon()
         Dim form = Shown()
         Try
+            ' A click on the ribbon's Bold button (the tool has no caption: its key shows) presses it.
+            Dim bold = "Bold"
+            ShownItem(form._Form1_Toolbars_Dock_Area_Top, bold).PerformClick()
+            Application.DoEvents()
+            Assert.True(DirectCast(form.UltraToolbarsManager1.Tools("Bold"), StateButtonTool).Checked)
+            Assert.True(DirectCast(ShownItem(form._Form1_Toolbars_Dock_Area_Top, bold), ToolStripButton).Checked)
             form.chkMinimizeRibbon.Checked = True
+            Application.DoEvents()
             Assert.True(form.UltraToolbarsManager1.Ribbon.IsMinimized)
+            Assert.Null(ShownItem(form._Form1_Toolbars_Dock_Area_Top, bold))
             form.chkMinimizeRibbon.Checked = False
+            Application.DoEvents()
             Assert.False(form.UltraToolbarsManager1.Ribbon.IsMinimized)
+            Assert.NotNull(ShownItem(form._Form1_Toolbars_Dock_Area_Top, bold))
         Finally
             form.Close()
         End Try

@@ -69,6 +69,10 @@ Public Class FormToolBarFilterSamplesTests
         check.Checked = True
         Dim filter = Assert.IsType(Of ToolSeparatorDrawFilter)(DrawSample.ToolBarsManager.DrawFilter)
         Assert.Empty(filter.ToolSeparatorRectangles)
+        ' Drawn again, the toolbars' separators go through the filter.
+        Application.DoEvents()
+        DrawSample.Refresh()
+        Assert.NotEmpty(filter.ToolSeparatorRectangles)
         ' While the cue for the separators is pending, a change is ignored.
         check.Checked = False
         Assert.Same(filter, DrawSample.ToolBarsManager.DrawFilter)
@@ -87,6 +91,10 @@ Public Class FormToolBarFilterSamplesTests
         Part(Of CheckBox)(form, "checkBoxLogoDrawFilter").Checked = True
         Dim filter = Assert.IsType(Of LogoDrawFilter)(DrawSample.ToolBarsManager.DrawFilter)
         Assert.Equal(Rectangle.Empty, filter.LogoScreenRectangle)
+        ' The toolbars are drawn again with the filter: it draws the logo on the main menu bar.
+        Application.DoEvents()
+        DrawSample.Refresh()
+        Assert.NotEqual(Rectangle.Empty, filter.LogoScreenRectangle)
         ' Going back to the other draw tab clears the filter.
         SelectTab("tabControlDraw", "drawBasic")
         Assert.Null(DrawSample.ToolBarsManager.DrawFilter)

@@ -5,11 +5,11 @@ Imports Xunit
 
 Public Class Form1Tests
 
-    ' Presses the left button on the grid's line (0 = the column headers), as a click does.
-    Private Shared Sub ClickLine(grid As UltraGrid, line As Integer)
+    ' Presses the left button on the grid's line (0 = the column headers) at x, as a click does.
+    Private Shared Sub ClickLine(grid As UltraGrid, line As Integer, Optional x As Integer = 200)
         Dim lineHeight = CInt(GetType(UltraGrid).GetProperty("LineHeight", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(grid))
         Dim onMouseDown = GetType(UltraGrid).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic)
-        onMouseDown.Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 200, line * lineHeight + lineHeight \ 2, 0)})
+        onMouseDown.Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, x, line * lineHeight + lineHeight \ 2, 0)})
     End Sub
 
     <Fact>
@@ -38,7 +38,9 @@ Public Class Form1Tests
         Try
             form.Show()
             Application.DoEvents()
-            form.UltraGrid1.Rows(1).Expanded = True
+            ' The second customer's expansion indicator, left of its cells.
+            ClickLine(form.UltraGrid1, 2, 5)
+            Assert.True(form.UltraGrid1.Rows(1).Expanded)
 
             ' Lines: headers, customer 1, customer 2, order headers, orders 1 and 2 of customer 2.
             ClickLine(form.UltraGrid1, 5)

@@ -42,6 +42,25 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub ScrollBarsAndAMaxHeight_ShowTheEventsInAScrollingAreaAboveTheSlots()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            form.UltraComboEditor_Scrolling.SelectedIndex = 2
+            form.UltraNumericEditor_PreferredMaxHeight.Value = 100
+            form.dayView.Refresh()
+            ' The slots start below the 20 pixel day headers and the 100 pixel area.
+            Dim firstSlotRow = Enumerable.Range(0, form.dayView.Height).First(Function(y) form.dayView.DateTimeFromPoint(New Point(form.dayView.Width \ 2, y)).HasValue)
+            Assert.Equal(120, firstSlotRow)
+            Dim bar = form.dayView.Controls.OfType(Of VScrollBar)().Single()
+            Assert.True(bar.Visible)
+            Assert.Equal(14, bar.Maximum)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PreferredMaxHeightEditor_SetsTheAreaHeight()
         Dim form As New Form1()
         Try

@@ -56,6 +56,43 @@ Public Class FrmMainTests
     End Sub
 
     <Fact>
+    Public Sub Generate_SavedWorkbookHoldsTintPatternGradientAndColumnWidth()
+        Dim form As New frmMain()
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "234_colormodel.xlsx")
+        Try
+            form.Show()
+            Application.DoEvents()
+            Find(Of UltraComboEditor)(form, "cboTint").SelectedIndex = 14
+            Find(Of UltraComboEditor)(form, "cboGradientType").SelectedIndex = 0
+            Generate(form).Workbook.Save(path)
+
+            Using document = DocumentFormat.OpenXml.Packaging.SpreadsheetDocument.Open(path, False)
+                Dim part = document.WorkbookPart.WorksheetParts.Single()
+                Dim styles = document.WorkbookPart.WorkbookStylesPart.Stylesheet
+                Dim fillOf = Function(address As String)
+                                 Dim cell = part.Worksheet.Descendants(Of DocumentFormat.OpenXml.Spreadsheet.Cell)().Single(Function(c) c.CellReference.Value = address)
+                                 Dim format = DirectCast(styles.CellFormats.ChildElements(CInt(cell.StyleIndex.Value)), DocumentFormat.OpenXml.Spreadsheet.CellFormat)
+                                 Return DirectCast(styles.Fills.ChildElements(CInt(format.FillId.Value)), DocumentFormat.OpenXml.Spreadsheet.Fill)
+                             End Function
+                Dim solid = fillOf("B3").PatternFill
+                Assert.Equal(Color.LightBlue.ToArgb().ToString("X8"), solid.ForegroundColor.Rgb.Value)
+                Assert.Equal(0.5, solid.ForegroundColor.Tint.Value, 6)
+                Dim pattern = fillOf("A5").PatternFill
+                Assert.Equal(Color.YellowGreen.ToArgb().ToString("X8"), pattern.ForegroundColor.Rgb.Value)
+                Assert.Equal(Color.DarkOrange.ToArgb().ToString("X8"), pattern.BackgroundColor.Rgb.Value)
+                Dim gradient = fillOf("B9").GradientFill
+                Assert.Equal(45.0, gradient.Degree.Value)
+                Assert.Equal(Color.PaleGreen.ToArgb().ToString("X8"), gradient.Elements(Of DocumentFormat.OpenXml.Spreadsheet.GradientStop)().Last().Color.Rgb.Value)
+                Assert.Equal(96 / 7, part.Worksheet.GetFirstChild(Of DocumentFormat.OpenXml.Spreadsheet.SheetFormatProperties)().DefaultColumnWidth.Value, 2)
+                Assert.Empty(New DocumentFormat.OpenXml.Validation.OpenXmlValidator().Validate(document))
+            End Using
+        Finally
+            form.Close()
+            IO.File.Delete(path)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Generate_ByDefault_WritesARectangularGradientFromTheCentre()
         Dim form As New frmMain()
         Try

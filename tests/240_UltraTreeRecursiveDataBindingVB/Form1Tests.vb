@@ -4,9 +4,10 @@ Imports Infragistics.Win.UltraWinTree
 Imports UltraTree_Recursive_DataBinding_VB
 Imports Xunit
 
-' The form's Load reads Flights.mdb through OleDb, which Mono does not implement. These tests put
-' an Employees table of the same shape, related to itself as InitializeDataSet relates it, into
-' the form's data set and run the rest of Load: InitializeUI and the tree's binding.
+' The form's Load reads Flights.mdb's Employees from the data file that App.config's
+' FlightsDataFile names (Mono has no OleDb). The other tests put an Employees table of the same
+' shape, related to itself as InitializeDataSet relates it, into the form's data set and run the
+' rest of Load: InitializeUI and the tree's binding.
 Public Class Form1Tests
 
     Private Const Instance As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
@@ -134,6 +135,20 @@ Public Class Form1Tests
             Assert.Same(form.ultraTree1, DirectCast(preview.Document, UltraTreePrintDocument).Tree)
         Finally
             timer.Stop()
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Load_ShowsTheEmployeesOfTheDataFileUnderTheirSupervisors()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim shown = form.ultraTree1.Nodes.Where(Function(n) n.Visible).ToArray()
+            Assert.Equal("Morgan", shown.Single().Cells("Last Name").Value)
+            Assert.Equal({"Carter", "Diaz"}, shown(0).Nodes.Select(Function(n) CStr(n.Cells("Last Name").Value)).ToArray())
+        Finally
             form.Close()
         End Try
     End Sub

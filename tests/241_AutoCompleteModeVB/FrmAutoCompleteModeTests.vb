@@ -53,4 +53,37 @@ Public Class FrmAutoCompleteModeTests
         End Try
     End Sub
 
+    Private Shared Sub Type(control As Control, text As String)
+        Dim onKeyPress = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each c As Char In text
+            onKeyPress.Invoke(control, New Object() {New KeyPressEventArgs(c)})
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Typing_AppendsTheFirstMatchAndSuggestsTheMatches()
+        Dim form As New frmAutoCompleteMode()
+        Try
+            form.Show()
+            Dim editor = Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(form, "ultraComboEditor1")
+            editor.Focus()
+            Type(editor, "bl")
+            Assert.Equal("Blackberry", editor.Text)
+            Assert.Equal("B1", editor.Value)
+            Assert.Equal("ackberry", editor.SelectedText)
+            Dim suggestions = form.Controls.OfType(Of ListBox)().Single(Function(l) l.Visible AndAlso l.Left = editor.Left)
+            Assert.Equal(New Object() {"Blackberry", "Blueberry"}, suggestions.Items.Cast(Of Object)().ToArray())
+
+            Dim combo = Find(Of Infragistics.Win.UltraWinGrid.UltraCombo)(form, "ultraCombo1")
+            combo.Focus()
+            Type(combo, "pa")
+            Assert.Equal("Papaya", combo.Text)
+            Assert.Equal("P0", combo.Value)
+            suggestions = form.Controls.OfType(Of ListBox)().Single(Function(l) l.Visible AndAlso l.Left = combo.Left)
+            Assert.Equal(New Object() {"Papaya", "Passion Fruit"}, suggestions.Items.Cast(Of Object)().ToArray())
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

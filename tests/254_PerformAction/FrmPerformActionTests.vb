@@ -33,6 +33,23 @@ Public Class FrmPerformActionTests
     End Sub
 
     <Fact>
+    Public Sub AKeyMappedToNextDay_MovesTheActiveDayWhenPressedInTheView()
+        Dim form As New frmPerformAction()
+        Try
+            form.Show()
+            Perform(form, "ActivateToday")
+            form.TabControl1.SelectedTab = form.KeyMappings
+            form.cboKeys.SelectedItem = "Right"
+            form.cboActionToMap.SelectedItem = "NextDay"
+            form.cmdAddKeyMapping.PerformClick()
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.UltraMonthViewSingle1, New Object() {New KeyEventArgs(Keys.Right)})
+            Assert.Equal(Date.Today.AddDays(1), form.UltraCalendarInfo1.ActiveDay.Date)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Perform_RunsTheActionAndListsTheStateFlagsThatAreSet()
         Dim form As New frmPerformAction()
         Try

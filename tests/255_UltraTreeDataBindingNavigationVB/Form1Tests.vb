@@ -3,9 +3,10 @@ Imports Infragistics.Win.UltraWinTree
 Imports UltraTree_DataBinding_Navigation_VB
 Imports Xunit
 
-' The form's Load reads Flights.mdb through OleDb, which Mono does not implement. These tests put
-' tables of the same shape and the same relations into the form's data set and bind the trees as
-' Load does, so the trees' ColumnSetGenerated and InitializeDataNode handlers run on them.
+' The form's Load reads Flights.mdb's tables from the data file that App.config's FlightsDataFile
+' names (Mono has no OleDb). The other tests put tables of the same shape and the same relations
+' into the form's data set and bind the trees as Load does, so the trees' ColumnSetGenerated and
+' InitializeDataNode handlers run on them.
 Public Class Form1Tests
 
     Private Shared Function DataOf(form As Form1) As DataSet
@@ -62,6 +63,20 @@ Public Class Form1Tests
             Assert.Equal("Ann Lee", passengers(0).Cells("Full Name").Value)
             Assert.Equal("Bob Ray", passengers(1).Cells("Full Name").Value)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub Load_ShowsTheSpacePortsOfTheDataFile_AndTheCurrentPassenger()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Assert.Equal(5, form.ultraTreeFlights.Nodes.Count)
+            Assert.Equal("Cape Canaveral", form.ultraTreeFlights.Nodes(0).Text)
+            Assert.Equal("Bob", form.txtFirstName.Text)
+        Finally
+            form.Close()
+        End Try
     End Sub
 
 End Class

@@ -4,8 +4,8 @@ Imports Xunit
 
 ''' <summary>
 ''' The form's two buttons bind the grid to what these add-ons return; its InitializeLayout picks the
-''' layout by the data set's name and reads the columns below. (The form itself holds an OleDb
-''' connection, which Mono cannot create, so it is not built here.)
+''' layout by the data set's name and reads the columns below. Given a connection (here SQLite, as
+''' Mono has no OleDb) they run their queries on it.
 ''' </summary>
 Public Class DataAddOnTests
     Implements IDisposable

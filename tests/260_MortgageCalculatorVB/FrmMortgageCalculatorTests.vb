@@ -41,15 +41,23 @@ Public Class FrmMortgageCalculatorTests
         End Try
     End Sub
 
+    ' Types the text into the cell as the user does: a press on the cell puts it in edit mode, leaving edit mode writes it back.
+    Private Shared Sub TypeInto(grid As UltraGrid, cell As UltraGridCell, text As String)
+        Dim r = cell.GetUIElement(Nothing, Nothing).Rect
+        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + 5, 0)})
+        grid.Controls.OfType(Of TextBox)().Single().Text = text
+        grid.PerformAction(UltraGridAction.ExitEditMode)
+    End Sub
+
     <Fact>
-    Public Sub CalculatePayment_FollowsTheEnteredLoan()
+    Public Sub CalculatePayment_FollowsTheLoanTypedIntoTheGrid()
         Dim form As New frmMortgageCalculator()
         Try
             form.Show()
             Dim row = form.grdCalcPayment.Rows(0)
-            row.Cells("Principal").Value = 250000D
-            row.Cells("Rate").Value = 4D
-            row.Cells("Term").Value = 30
+            TypeInto(form.grdCalcPayment, row.Cells("Principal"), "250000")
+            TypeInto(form.grdCalcPayment, row.Cells("Rate"), "4")
+            TypeInto(form.grdCalcPayment, row.Cells("Term"), "30")
             form.cmdCalculatePayment.PerformClick()
             Assert.Equal(Expected(250000, 4, 30, 12), CDec(row.Cells("Payment").Value))
         Finally

@@ -82,6 +82,31 @@ namespace InfragisticsSamples263.Tests
         }
 
         [Fact]
+        public void Load_WritesTheChartsTheirRowHeightAndTheColumnWidth()
+        {
+            SampleForm form = new SampleForm();
+            try
+            {
+                ShowAndFindSpreadsheet(form);
+                using (var document = DocumentFormat.OpenXml.Packaging.SpreadsheetDocument.Open(Path.Combine(this.directory, "newFile.xlsx"), false))
+                {
+                    var sheet = document.WorkbookPart.WorksheetParts.Single().Worksheet;
+                    // 7000 256ths of a character, and padding; row 2 is 3000 twentieths of a point high.
+                    Assert.InRange(sheet.GetFirstChild<DocumentFormat.OpenXml.Spreadsheet.SheetFormatProperties>().DefaultColumnWidth.Value, 7000 / 256.0, 7000 / 256.0 + 1);
+                    Assert.Equal(150.0, sheet.Descendants<DocumentFormat.OpenXml.Spreadsheet.Row>().Single(r => r.RowIndex.Value == 2).Height.Value);
+                    var charts = document.WorkbookPart.WorksheetParts.Single().DrawingsPart.ChartParts.Select(c => c.ChartSpace.InnerText).ToList();
+                    Assert.Equal(new[] { "Line Chart", "Column Chart", "Area Chart" }, charts.Take(3).Select(c => c.Substring(0, c.IndexOf('\''))));
+                    Assert.Contains("'Sheet1'!$B$5:$B$6", charts[3]);
+                    Assert.Empty(new DocumentFormat.OpenXml.Validation.OpenXmlValidator().Validate(document));
+                }
+            }
+            finally
+            {
+                form.Close();
+            }
+        }
+
+        [Fact]
         public void InitializeForm_FillsTheCaptionAndTheSampleInformation()
         {
             SampleForm form = new SampleForm();

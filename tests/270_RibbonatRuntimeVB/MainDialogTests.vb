@@ -32,6 +32,16 @@ Public Class MainDialogTests
         End Get
     End Property
 
+    ''' <summary>The item showing the text on the strips under the control (the ribbon's tabs, groups and quick access toolbar), Nothing if none.</summary>
+    Private Shared Function Shown(root As Control, text As String) As ToolStripItem
+        For Each child As Control In root.Controls
+            Dim strip = TryCast(child, ToolStrip)
+            Dim item = If(strip IsNot Nothing, strip.Items.Cast(Of ToolStripItem)().FirstOrDefault(Function(i) i.Text = text), Shown(child, text))
+            If item IsNot Nothing Then Return item
+        Next
+        Return Nothing
+    End Function
+
     Private Function LastLogLine() As String
         Return CStr(form.lstEvents.Items(form.lstEvents.Items.Count - 1))
     End Function
@@ -85,7 +95,7 @@ Public Class MainDialogTests
 
     <Fact>
     Public Sub SelectingARibbonTab_ShowsItsPage_AndIsLogged()
-        Manager.Ribbon.SelectedTab = Manager.Ribbon.Tabs("Vertical Groups")
+        Shown(form._Form1_Toolbars_Dock_Area_Top, Manager.Ribbon.Tabs("Vertical Groups").Caption).PerformClick()
         Assert.Equal("Vertical Groups", form.ultraTabControl1.SelectedTab.Key)
         Assert.StartsWith("AfterRibbonTabSelected", LastLogLine())
         Assert.Contains(form.lstEvents.Items.Cast(Of String)(), Function(l) l.StartsWith("BeforeRibbonTabSelected"))
@@ -93,7 +103,7 @@ Public Class MainDialogTests
 
     <Fact>
     Public Sub ToolClicks_AndGalleryEvents_AreLogged()
-        GetType(UltraToolbarsManager).GetMethod("ClickTool", Instance).Invoke(Manager, {Manager.Tools("Bold")})
+        Shown(form._Form1_Toolbars_Dock_Area_Top, Manager.Tools("Bold").SharedProps.Caption).PerformClick()
         Assert.StartsWith("ToolClick", LastLogLine())
 
         GetType(UltraToolbarsManager).GetMethod("ClickGalleryItem", Instance).Invoke(Manager, {Gallery, Gallery.Items("Pie")})

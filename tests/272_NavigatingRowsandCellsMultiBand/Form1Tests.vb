@@ -61,6 +61,23 @@ Public Class Form1Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub NextRow_AsTheFirstClick_GoesFromTheRowTheGridActivatedOnFocus_ToItsFirstOrderShownExpanded()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            ' The grid is first in the tab order, so it has the focus when the form shows.
+            form.UltraGrid1.Focus()
+            Dim first = form.UltraGrid1.Rows(0)
+            Assert.Same(first, form.UltraGrid1.ActiveRow)
+            form.NextRow.PerformClick()
+            Assert.Same(first.GetChild(Infragistics.Win.UltraWinGrid.ChildRow.First), form.UltraGrid1.ActiveRow)
+            Assert.True(first.Expanded)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class
 
 Friend Module RowExtensions

@@ -21,10 +21,28 @@ Public Class Form1Tests
         Next
     End Sub
 
-    ' Rests the mouse on the gallery's item (Nothing: leaves the gallery), or clicks it.
+    ' The item showing the text on the ribbon's strips.
+    Private Shared Function ShownItem(root As Control, text As String) As ToolStripItem
+        For Each child As Control In root.Controls
+            Dim strip = TryCast(child, ToolStrip)
+            Dim item = If(strip IsNot Nothing, strip.Items.Cast(Of ToolStripItem)().FirstOrDefault(Function(i) i.Text = text), ShownItem(child, text))
+            If item IsNot Nothing Then Return item
+        Next
+        Return Nothing
+    End Function
+
+    ' Rests the mouse on the gallery's item in its drop-down on the ribbon (Nothing: leaves the gallery), or clicks it.
     Private Shared Sub Hover(form As Form1, galleryKey As String, itemKey As String)
         Dim gallery = DirectCast(form.UltraToolbarsManager1.Tools(galleryKey), PopupGalleryTool)
-        GetType(UltraToolbarsManager).GetMethod("ActivateGalleryItem", Instance).Invoke(form.UltraToolbarsManager1, {gallery, If(itemKey Is Nothing, Nothing, gallery.Items(itemKey))})
+        If itemKey Is Nothing Then
+            GetType(UltraToolbarsManager).GetMethod("ActivateGalleryItem", Instance).Invoke(form.UltraToolbarsManager1, {gallery, Nothing})
+            Return
+        End If
+        Application.DoEvents()
+        Dim button = DirectCast(ShownItem(form, If(gallery.SharedProps.Caption, gallery.Key)), ToolStripDropDownItem)
+        button.ShowDropDown()
+        Dim item = button.DropDownItems.Cast(Of ToolStripItem)().Single(Function(i) i.Text = If(gallery.Items(itemKey).Title, itemKey))
+        GetType(ToolStripItem).GetMethod("OnMouseEnter", Instance).Invoke(item, {EventArgs.Empty})
     End Sub
 
     Private Shared Sub Click(form As Form1, galleryKey As String, itemKey As String)

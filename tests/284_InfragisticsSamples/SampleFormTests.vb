@@ -44,6 +44,19 @@ Public Class SampleFormTests
     End Sub
 
     <Fact>
+    Public Sub WithDescendingChecked_AFirstHeaderClickSortsTheNamesDescending()
+        Run(Sub(form, grid, options)
+                options.CheckedIndex = 2
+                Dim header = grid.DisplayLayout.Bands(0).Columns("CategoryName").Header
+                Dim r = header.GetUIElement().Rect
+                GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + 5, 0)})
+                Dim names = grid.Rows.Select(Function(row) CStr(row.Cells("CategoryName").Value)).ToList()
+                Assert.Equal(names.OrderByDescending(Function(n) n).ToList(), names)
+                Assert.Equal(SortIndicator.Descending, header.Column.SortIndicator)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EachCategory_HoldsItsProducts()
         Dim categories = Infragistics.Samples.Data.DataUtil.CategoriesAndProducts
         Assert.Equal(17, categories.DataSet.Tables("Products").Rows.Count)

@@ -62,6 +62,27 @@ Public Class FormTests
     End Sub
 
     <Fact>
+    Public Sub FirstDayOfWeekMonday_StartsEveryWeekOfTheGridOnMonday()
+        Run(Sub(form)
+                Choose(form.cboFirstDayOfWeek, FirstDayOfWeek.Monday)
+                Dim days As New List(Of DayUIElement)
+                Dim walk As Action(Of UIElement) = Nothing
+                walk = Sub(e)
+                           e.VerifyChildElements()
+                           For Each child As UIElement In e.ChildElements
+                               If TypeOf child Is DayUIElement Then days.Add(CType(child, DayUIElement))
+                               walk(child)
+                           Next
+                       End Sub
+                walk(form.UltraMonthViewMulti1.UIElement)
+                ' The leftmost day of each row is a Monday.
+                Dim left = days.Min(Function(d) d.Rect.X)
+                Assert.NotEmpty(days.Where(Function(d) d.Rect.X = left))
+                Assert.All(days.Where(Function(d) d.Rect.X = left), Sub(d) Assert.Equal(System.DayOfWeek.Monday, d.Date.DayOfWeek))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EnumCombos_SetBothControls_OrTheCalendarInfo()
         Run(Sub(form)
                 Choose(form.cboBorderStyleDay, UIElementBorderStyle.Dotted)

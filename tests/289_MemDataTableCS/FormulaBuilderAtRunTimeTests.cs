@@ -70,7 +70,7 @@ namespace MemDataTable_CS.Tests
         }
 
         [Fact]
-        public void SelectingOneColumn_EnablesTheButton_AndTheButtonSetsTheColumnFormula()
+        public void SelectingOneColumn_EnablesTheButton_AndTheButtonsFormulaFillsTheColumn()
         {
             FormulaBuilderAtRunTime form = new FormulaBuilderAtRunTime();
             try
@@ -84,6 +84,8 @@ namespace MemDataTable_CS.Tests
                 AnswerDialog(d => SetFormula(d, "[Column 1] * 2"), DialogResult.OK);
                 button.PerformClick();
                 Assert.Equal("[Column 1] * 2", column.Formula);
+                foreach (UltraGridRow row in Grid(form).Rows)
+                    Assert.Equal(2.0 * (int)row.Cells["Column 1"].Value, row.Cells[column].Value);
             }
             finally
             {
@@ -92,13 +94,14 @@ namespace MemDataTable_CS.Tests
         }
 
         [Fact]
-        public void SummaryButton_AddsASummaryWithTheFormula_OfferingOnlyItsOwnColumn_AndCancelRemovesANewOne()
+        public void SummaryButton_AddsASummaryOfTheFormula_OfferingOnlyItsOwnColumn_AndCancelRemovesANewOne()
         {
             FormulaBuilderAtRunTime form = new FormulaBuilderAtRunTime();
             try
             {
                 form.Show();
                 UltraGridBand band = Grid(form).DisplayLayout.Bands[0];
+                band.Columns["Unbound 3"].Formula = "[Column 1] + 1";
                 AnswerDialog(d => SetFormula(d, "sum([Unbound 3])"), DialogResult.Cancel);
                 PressSummaryButtonOfLastColumn(Grid(form));
                 Assert.False(band.Summaries.Exists("SummaryUnbound 3"));
@@ -115,6 +118,7 @@ namespace MemDataTable_CS.Tests
                 SummarySettings summary = band.Summaries["SummaryUnbound 3"];
                 Assert.Equal("sum([Unbound 3])", summary.Formula);
                 Assert.Equal(SummaryDisplayAreas.Default, summary.SummaryDisplayArea);
+                Assert.Equal((Grid(form).Rows.Sum(r => (int)r.Cells["Column 1"].Value) + 10).ToString(), Grid(form).Rows.SummaryValues["SummaryUnbound 3"].SummaryText);
             }
             finally
             {

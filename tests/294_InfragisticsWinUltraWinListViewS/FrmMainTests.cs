@@ -262,5 +262,34 @@ namespace InfragisticsWinUltraWinListViewS.Tests
             Assert.True(support.DeleteFileSystemObject(item));
             Assert.False(File.Exists(Path.Combine(this.folder, "a.txt")));
         }
+
+        [Fact]
+        public void ByMouse_TheListShowsTheFolder_AClickSelects_AClickOnTheActiveItemRenamesIt_ADoubleClickOpensAFolder()
+        {
+            this.Show(DialogResult.Yes);
+            UltraNavigationBar bar = this.Field<UltraNavigationBar>("unbFolders");
+            Assert.IsType<UltraToolbarsDockArea>(bar.Parent.Parent.Parent);
+            Assert.Equal(this.List.Parent.ClientSize, this.List.Size);
+            this.SelectTestFolder();
+
+            UltraListViewItem file = this.List.Items[1];
+            System.Drawing.Rectangle row = file.UIElement.Rect;
+            MouseEventArgs click = new MouseEventArgs(MouseButtons.Left, 1, row.X + 30, row.Y + row.Height / 2, 0);
+            Raise(this.List, "OnMouseDown", click);
+            Assert.Same(file, this.List.ActiveItem);
+            Assert.True(file.IsSelected);
+            Raise(this.List, "OnMouseDown", click);
+            TextBox box = this.List.Controls.OfType<TextBox>().Single();
+            box.Text = "c.txt";
+            Raise(box, "OnKeyDown", new KeyEventArgs(Keys.Enter));
+            Assert.True(File.Exists(Path.Combine(this.folder, "c.txt")));
+            Assert.Equal("c.txt", file.Text);
+            Assert.Empty(this.List.Controls.OfType<TextBox>());
+
+            row = this.List.Items[0].UIElement.Rect;
+            Raise(this.List, "OnMouseDoubleClick", new MouseEventArgs(MouseButtons.Left, 2, row.X + 30, row.Y + row.Height / 2, 0));
+            Assert.Equal(Path.Combine(this.folder, "Sub"), this.Tree.ActiveNode.Key);
+            Assert.Equal(new[] { "b.txt" }, this.List.Items.Cast<UltraListViewItem>().Select(i => i.Text).ToArray());
+        }
     }
 }

@@ -198,4 +198,29 @@ Public Class FrmMainTests
         Assert.False(IO.File.Exists(Path.Combine(folder, "a.txt")))
     End Sub
 
+    <Fact>
+    Public Sub ByMouse_TheListShowsTheFolder_AClickSelects_AClickOnTheActiveItemRenamesIt_ADoubleClickOpensAFolder()
+        ShowForm(DialogResult.Yes)
+        Assert.IsType(Of UltraToolbarsDockArea)(form.unbFolders.Parent.Parent.Parent)
+        Assert.Equal(form.lvwFiles.Parent.ClientSize, form.lvwFiles.Size)
+        SelectTestFolder()
+
+        Dim item = form.lvwFiles.Items(1)
+        Dim row = item.UIElement.Rect
+        Dim click As New MouseEventArgs(MouseButtons.Left, 1, row.X + 30, row.Y + row.Height \ 2, 0)
+        Raise(form.lvwFiles, "OnMouseDown", click)
+        Assert.Same(item, form.lvwFiles.ActiveItem)
+        Raise(form.lvwFiles, "OnMouseDown", click)
+        Dim box = form.lvwFiles.Controls.OfType(Of TextBox)().Single()
+        box.Text = "c.txt"
+        Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Assert.True(File.Exists(Path.Combine(folder, "c.txt")))
+        Assert.Equal("c.txt", item.Text)
+
+        row = form.lvwFiles.Items(0).UIElement.Rect
+        Raise(form.lvwFiles, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, row.X + 30, row.Y + row.Height \ 2, 0))
+        Assert.Equal(Path.Combine(folder, "Sub"), form.tvwFolders.ActiveNode.Key)
+        Assert.Equal({"b.txt"}, form.lvwFiles.Items.Cast(Of UltraListViewItem)().Select(Function(i) i.Text).ToArray())
+    End Sub
+
 End Class

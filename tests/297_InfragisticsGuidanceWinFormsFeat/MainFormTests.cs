@@ -173,7 +173,7 @@ namespace FeatureBrowser.Tests
         }
     }
 
-    /// <summary>The data folder comes from the registry (Mono keeps its own registry, so a key is made for the test).</summary>
+    /// <summary>The data folder comes from the registry (Mono keeps its own registry, so a key is made for the test), else from the WinDataDir setting.</summary>
     public class DataFolderTests : IDisposable
     {
         private const BindingFlags Any = BindingFlags.Static | BindingFlags.NonPublic | BindingFlags.Public;
@@ -185,6 +185,7 @@ namespace FeatureBrowser.Tests
         {
             ProgramType.GetField("_applicationDataFolder", Any).SetValue(null, null);
             ProgramType.GetField("_samplesRootFolder", Any).SetValue(null, null);
+            ProgramType.Assembly.GetType("Infragistics.Guidance.WinForms.FeatureBrowser.Data.Database").GetField("_instance", Any).SetValue(null, null);
         }
 
         public void Dispose()
@@ -217,7 +218,7 @@ namespace FeatureBrowser.Tests
             Assert.Equal(this.data, Read("ApplicationDataFolder"));
             Assert.Equal(Path.GetDirectoryName(this.data), Read("SamplesRootFolder"));
 
-            // The data folder holds no database (the part ships none).
+            // That data folder holds no catalogue.
             Type database = ProgramType.Assembly.GetType("Infragistics.Guidance.WinForms.FeatureBrowser.Data.Database");
             TargetInvocationException error = Assert.Throws<TargetInvocationException>(() => database.GetProperty("Instance", Any).GetValue(null));
             Assert.IsType<FileNotFoundException>(error.InnerException);
@@ -232,30 +233,25 @@ namespace FeatureBrowser.Tests
         }
 
         [Fact]
-        public void AMissingKey_IsReported_AndIsAnError()
+        public void WithoutTheKey_TheCatalogueBesideTheExe_GivesTheCategories_AndTheSearch()
         {
-            Timer timer = new Timer { Interval = 50 };
-            string shown = null;
-            timer.Tick += (s, e) =>
-            {
-                foreach (Form open in Application.OpenForms.Cast<Form>().ToArray())
-                    if (open.Modal)
-                    {
-                        timer.Stop();
-                        shown = open.Text;
-                        open.DialogResult = DialogResult.OK;
-                    }
-            };
-            timer.Start();
+            MainForm form = new MainForm();
             try
             {
-                Assert.Throws<ApplicationException>(() => Read("ApplicationDataFolder"));
+                Infragistics.Guidance.WinForms.FeatureBrowser.Interaction.FeatureBrowserController.AttachToView(form);
+                form.Show();
+                UltraExplorerBar explorer = (UltraExplorerBar)typeof(MainForm).GetField("categoryExplorer", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(form);
+                Assert.Equal(new[] { "Grid", "Tree", "Application Styling" }, explorer.Groups.Cast<UltraExplorerBarGroup>().Select(g => g.Text).ToArray());
+
+                SampleSearchControl search = (SampleSearchControl)typeof(MainForm).GetField("_sampleSearchControl", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(form);
+                UltraCombo combo = (UltraCombo)typeof(SampleSearchControl).GetField("searchCombo", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(search);
+                combo.Text = "PASSENGERS tree";
+                Assert.Equal("Data Binding Navigation", ((Sample)combo.Rows.Single().ListObject).DisplayName);
             }
             finally
             {
-                timer.Stop();
+                form.Close();
             }
-            Assert.Equal("Samples not installed", shown);
         }
     }
 }

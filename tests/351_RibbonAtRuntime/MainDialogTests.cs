@@ -33,6 +33,22 @@ public class MainDialogTests : IDisposable
     private UltraToolbarsManager Manager { get { return Field<UltraToolbarsManager>("ultraToolbarsManager1"); } }
     private PopupGalleryTool Gallery { get { return (PopupGalleryTool)Manager.Tools["Chart Types"]; } }
     private string[] Log { get { return Field<ListBox>("lstEvents").Items.Cast<string>().ToArray(); } }
+    private Control RibbonArea { get { return Field<Control>("_Form1_Toolbars_Dock_Area_Top"); } }
+
+    /// <summary>The item showing the text on the strips under the control (the ribbon's tabs, groups and quick access toolbar), null if none.</summary>
+    private static ToolStripItem Shown(Control root, string text)
+    {
+        foreach (Control child in root.Controls)
+        {
+            ToolStrip strip = child as ToolStrip;
+            ToolStripItem item = strip != null ? strip.Items.Cast<ToolStripItem>().FirstOrDefault(i => i.Text == text) : Shown(child, text);
+            if (item != null)
+                return item;
+        }
+        return null;
+    }
+
+    private string Caption(string toolKey) { return Manager.Tools[toolKey].SharedProps.Caption; }
 
     [Fact]
     public void Load_BuildsTheRibbonAndItsChartGallery()
@@ -57,16 +73,25 @@ public class MainDialogTests : IDisposable
     {
         UltraCheckEditor check = Field<UltraCheckEditor>("chkRibbonMinimized");
         check.Checked = true;
+        Application.DoEvents();
         Assert.True(Manager.Ribbon.IsMinimized);
+        // Only the tabs show; a click on one drops its groups down.
+        Assert.Null(Shown(RibbonArea, Caption("Paste")));
+        Shown(RibbonArea, Manager.Ribbon.Tabs["Home"].Caption).PerformClick();
+        Assert.StartsWith("AfterRibbonTabDropDown", Log.Last());
         check.Checked = false;
+        Application.DoEvents();
         Assert.False(Manager.Ribbon.IsMinimized);
+        Assert.NotNull(Shown(RibbonArea, Caption("Paste")));
     }
 
     [Fact]
     public void QatCombo_MovesTheQuickAccessToolbar()
     {
         Field<UltraComboEditor>("cboQatPosition").Value = QuickAccessToolbarLocation.BelowRibbon;
+        Application.DoEvents();
         Assert.Equal(QuickAccessToolbarLocation.BelowRibbon, Manager.Ribbon.QuickAccessToolbar.Location);
+        Assert.True(Shown(RibbonArea, Caption("Undo")).Owner.Top > Shown(RibbonArea, Caption("Paste")).Owner.Parent.Top);
     }
 
     [Fact]
@@ -87,7 +112,7 @@ public class MainDialogTests : IDisposable
     [Fact]
     public void SelectingARibbonTab_ShowsItsHelpPage_AndIsLogged()
     {
-        Manager.Ribbon.SelectedTab = Manager.Ribbon.Tabs["Vertical Groups"];
+        Shown(RibbonArea, Manager.Ribbon.Tabs["Vertical Groups"].Caption).PerformClick();
         Assert.Equal("Vertical Groups", Field<UltraTabControl>("ultraTabControl1").SelectedTab.Key);
         Assert.StartsWith("AfterRibbonTabSelected", Log.Last());
         Assert.Contains(Log, l => l.StartsWith("BeforeRibbonTabSelected"));
@@ -96,7 +121,7 @@ public class MainDialogTests : IDisposable
     [Fact]
     public void ToolClicks_AndGalleryEvents_AreLogged()
     {
-        typeof(UltraToolbarsManager).GetMethod("ClickTool", Instance).Invoke(Manager, new object[] { Manager.Tools["Bold"] });
+        Shown(RibbonArea, Caption("Bold")).PerformClick();
         Assert.StartsWith("ToolClick", Log.Last());
 
         typeof(UltraToolbarsManager).GetMethod("ClickGalleryItem", Instance).Invoke(Manager, new object[] { Gallery, Gallery.Items["Pie"] });

@@ -59,4 +59,23 @@ public class RibbonTabItemVisibilityTests : IDisposable
         combo.SelectedIndex = 0;
         Assert.Equal((TabItemAreaDisplayStyle)0, Manager.Ribbon.TabItemAreaDisplayStyle);
     }
+
+    private static ToolStripItem[] ShownItems(Control root)
+    {
+        return root.Controls.Cast<Control>().SelectMany(c => c is ToolStrip ? ((ToolStrip)c).Items.Cast<ToolStripItem>() : ShownItems(c)).ToArray();
+    }
+
+    [Fact]
+    public void AutoHide_HidesTheRibbonsTabs_AndDefaultShowsThemAgain()
+    {
+        UltraComboEditor combo = Field<UltraComboEditor>(form, "cmboTabItemVisibility");
+        combo.SelectedIndex = (int)TabItemAreaDisplayStyle.AutoHide;
+        Application.DoEvents();
+        // Only the application menu and the button that drops the tabs down are left.
+        Assert.DoesNotContain(ShownItems(RibbonControl), i => i.Text == "Home");
+        Assert.Contains(ShownItems(RibbonControl), i => i.Text == "\u2026");
+        combo.SelectedIndex = (int)TabItemAreaDisplayStyle.Default;
+        Application.DoEvents();
+        Assert.Contains(ShownItems(RibbonControl), i => i.Text == "Home");
+    }
 }

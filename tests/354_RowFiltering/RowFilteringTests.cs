@@ -1,5 +1,6 @@
 using System;
 using System.Data;
+using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
 using Infragistics.Samples;
@@ -46,6 +47,17 @@ public class RowFilteringTests : IDisposable
         Assert.Equal(DefaultableBoolean.True, Grid.DisplayLayout.Override.AllowRowFiltering);
         Assert.Equal(RowFilterAction.RowsAndCells, Grid.DisplayLayout.Override.RowFilterAction);
         Assert.False(Field<UltraGroupBox>("gbxFilterInCells").Enabled);
+    }
+
+    [Fact]
+    public void PickingANameInTheHeadersFilterDropDown_ShowsOnlyThatCategory()
+    {
+        System.Drawing.Rectangle header = Grid.DisplayLayout.Bands[0].Columns["CategoryName"].Header.GetUIElement().Rect;
+        typeof(Control).GetMethod("OnMouseDown", Instance).Invoke(Grid, new object[] { new MouseEventArgs(MouseButtons.Left, 1, header.Right - 8, header.Y + header.Height / 2, 0) });
+        ContextMenuStrip dropDown = (ContextMenuStrip)typeof(UltraGrid).GetField("filterDropDown", Instance).GetValue(Grid);
+        dropDown.Items.Cast<ToolStripItem>().Single(i => i.Text == "Seafood").PerformClick();
+        dropDown.Close();
+        Assert.Equal(new[] { "Seafood" }, Grid.Rows.Where(r => !r.HiddenResolved).Select(r => r.Cells["CategoryName"].Text).ToArray());
     }
 
     [Fact]

@@ -163,12 +163,62 @@ namespace SamplesBrowser.Tests
 				Assert.Equal(new[] { "FeatureSample" }, SampleData.Instance.FeatureSamplesFilterCriteria.FilteredInSamplesByText.Select(s => s.Name));
 				Assert.Equal(new[] { "Grids" }, grid.Rows.Select(r => r.Cells["Name"].Text));
 
+				// Each key narrows the grid from the index's words: part of a word, and whole words (AND).
+				search.Text = "UniqueSearch";
+				Assert.Equal(new[] { "Grids" }, grid.Rows.Select(r => r.Cells["Name"].Text));
+				search.Text = "form1 uniquesearchtoken";
+				Assert.Equal(new[] { "FeatureSample" }, SampleData.Instance.FeatureSamplesFilterCriteria.FilteredInSamplesByText.Select(s => s.Name));
+
 				search.Text = "nosuchtext";
 				Assert.Equal(0, categories.FilteredInCount);
 				Assert.Equal(0, grid.Rows.Count);
 
 				search.Text = string.Empty;
 				Assert.Equal(3, grid.Rows.Count);
+			}
+		}
+
+		/// <summary>
+		/// A right click on a showcase tile shows its application bar; its Launch button starts the
+		/// sample, and the launch overlay ends once the sample has started.
+		/// </summary>
+		[Fact]
+		public void TileAppBarLaunchesTheSampleAndTheOverlayEnds()
+		{
+			using (frmMain form = ShowBrowser())
+			{
+				UltraLiveTileView tiles = Get<UltraLiveTileView>(form, "lvtMain");
+				TileBase tile = tiles.Groups["Finance"].Tiles[0];
+				var bounds = (System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<object, System.Drawing.Rectangle>>)typeof(UltraLiveTileView).GetMethod("GetTileBounds", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(tiles, null);
+				System.Drawing.Point point = bounds.Single(b => b.Key == tile).Value.Location + new System.Drawing.Size(5, 5);
+				typeof(Control).GetMethod("OnMouseClick", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(tiles, new object[] { new MouseEventArgs(MouseButtons.Right, 1, point.X, point.Y, 0) });
+
+				Assert.Equal(new[] { tile }, tiles.SelectedTiles);
+				Button launch = tiles.Controls.Find("ApplicationBar", false).Single().Controls.OfType<Button>().First();
+				Assert.Equal("Launch", launch.Text);
+				Control overlay = Get<Control>(form, "uaiLaunchingSample");
+				launch.PerformClick();
+				for (int i = 0; i < 50 && overlay.Visible; i++)
+				{
+					System.Threading.Thread.Sleep(100);
+					Application.DoEvents();
+				}
+				Assert.False(overlay.Visible);
+			}
+		}
+
+		/// <summary>The bottom links show their text without markup, and a click raises LinkClicked for the link's target.</summary>
+		[Fact]
+		public void BottomLinksShowTheirTextAndRaiseTheirTarget()
+		{
+			using (frmMain form = ShowBrowser())
+			{
+				var legacy = Get<Infragistics.Win.FormattedLinkLabel.UltraFormattedLinkLabel>(form, "ufllLegacySamples2");
+				Assert.Equal("All Previous Samples", legacy.Text);
+				string target = null;
+				legacy.LinkClicked += (s, e) => { target = e.LinkRef; e.OpenLink = false; };
+				typeof(Control).GetMethod("OnClick", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(legacy, new object[] { EventArgs.Empty });
+				Assert.Equal(SampleData.LegacyFeatureBrowserExecutableName, target);
 			}
 		}
 
@@ -248,6 +298,21 @@ namespace SamplesBrowser.Tests
 					Assert.Equal(ValidationManager.Errors.Count, grid.Rows.Count);
 					UltraGridRow missing = grid.Rows.Single(r => (SamplesBrowser.Validation.ErrorType)r.Cells["ErrorType"].Value == SamplesBrowser.Validation.ErrorType.AssemblyFileForProjectNotFound);
 					Assert.Contains("Missing.csproj", missing.Cells["Description"].Text);
+					Func<string, System.Drawing.Rectangle> cellRect = key => (System.Drawing.Rectangle)typeof(UltraGrid).GetMethod("GetCellRect", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(grid, new object[] { missing.Cells[key] });
+
+					// The grid lies inside the dialog, so the description and the help button are in view; the action buttons are off the form.
+					Assert.True(grid.Right <= grid.Parent.ClientSize.Width);
+					Assert.True(cellRect("Description").Right <= grid.ClientSize.Width && cellRect("Error Help").Right <= grid.ClientSize.Width);
+					Assert.False(Get<Control>(dialog, "uddbActionsRenderer").Visible);
+
+					// Clicking the Actions cell hosts the drop-down button there, captioned by the cell, and drops down the actions for that error.
+					System.Drawing.Rectangle actions = cellRect("Actions");
+					typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(grid, new object[] { new MouseEventArgs(MouseButtons.Left, 1, actions.X + 5, actions.Y + 5, 0) });
+					Control editor = Get<Control>(dialog, "uddbActionsEditor");
+					Assert.True(editor.Visible && editor.Parent == grid);
+					Assert.Equal("Actions", editor.Text);
+					string solution = (string)Get<UltraToolbarsManager>(dialog, "ultraToolbarsManager1").Tools["Rebuild Solution"].SharedProps.Tag;
+					Assert.EndsWith("Samples.sln", solution);
 					dialog.Close();
 				}
 			}

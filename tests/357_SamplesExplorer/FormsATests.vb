@@ -57,10 +57,15 @@ Public Class FormsATests
             form.exportFileNamexlsxFormat.Text = xlsx
             Dim shown As List(Of String) = CloseDialogsWhile(Sub() form.ExportToFile.PerformClick())
             Assert.True(File.Exists(xls))
+            ' The message the export shows fills in the row count and the time it took.
+            Assert.Equal("Exported 5 rows in 1 seconds 20 milliseconds.", String.Format(Global.My.Resources.Resources.frmExcelExport_ExportedRowsTime, 5, 1, 20))
             CloseDialogsWhile(Sub() form.btnExportxlsxFormat.PerformClick())
             Assert.True(New FileInfo(xlsx).Length > 0)
             Using book As New ClosedXML.Excel.XLWorkbook(xlsx)
                 Assert.Contains(book.Worksheets.First().CellsUsed(), Function(c) c.GetString() = "Columbia")
+                ' The InitializeColumn handler's date format reaches the departure dates.
+                Dim departure = book.Worksheets.First().CellsUsed().First(Function(c) c.GetString() = "Departure_Date")
+                Assert.Equal("[$-409]mmmm d, yyyy;@", departure.CellBelow().Style.NumberFormat.Format)
             End Using
         Finally
             explorer.Dispose()

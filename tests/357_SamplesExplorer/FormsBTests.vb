@@ -935,6 +935,47 @@ Public Class FormsBTests
         End Try
     End Sub
 
+    ' A left press at the middle of the grid element, as the mouse gives it.
+    Private Shared Sub PressAt(ByVal g As UltraGrid, ByVal element As Infragistics.Win.UIElement)
+        Dim r As Rectangle = element.Rect
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)})
+    End Sub
+
+    Private Shared Function Texts(ByVal g As UltraGrid, ByVal key As String) As List(Of String)
+        Return g.Rows.Cast(Of UltraGridRow)().Where(Function(r) Not r.HiddenResolved).Select(Function(r) r.Cells(key).Text).ToList()
+    End Function
+
+    <Fact>
+    Public Sub FilterRowCellTypedIn_ShowsOnlyTheRowsStartingWithTheText()
+        Dim f As New frmFilterRow()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f)
+            PressAt(g, g.Rows.FilterRow.Cells("City").GetUIElement(Nothing, Nothing))
+            g.Controls.OfType(Of TextBox)().Single().Text = "se"
+            g.PerformAction(UltraGridAction.ExitEditMode)
+            Assert.Equal(New String() {"Seattle", "Seattle"}, Texts(g, "City"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SortHeaderClicks_SortTheShuttlesByName_UpThenDown()
+        Dim f As New frmSort()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f)
+            Dim header As Infragistics.Win.UltraWinGrid.ColumnHeader = g.DisplayLayout.Bands(0).Columns("Name").Header
+            PressAt(g, header.GetUIElement())
+            Assert.Equal(Texts(g, "Name").OrderBy(Function(n) n).ToList(), Texts(g, "Name"))
+            PressAt(g, header.GetUIElement())
+            Assert.Equal(Texts(g, "Name").OrderByDescending(Function(n) n).ToList(), Texts(g, "Name"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub UIElementsShowsThePropertiesAndAncestorsOfTheElementUnderTheMouse()
         Dim f As New frmUIElements()

@@ -21,6 +21,19 @@ namespace ToolbarsManagerDemo.Tests
             return (T)target.GetType().GetField(name, Instance).GetValue(target);
         }
 
+        /// <summary>The item showing the text on the toolbar strips under the control, null if none.</summary>
+        private static ToolStripItem Shown(Control root, Func<ToolStripItem, bool> match)
+        {
+            foreach (Control child in root.Controls)
+            {
+                ToolStrip strip = child as ToolStrip;
+                ToolStripItem item = strip != null ? strip.Items.Cast<ToolStripItem>().FirstOrDefault(match) : Shown(child, match);
+                if (item != null)
+                    return item;
+            }
+            return null;
+        }
+
         private static void Run(Action<global::ToolbarsManagerDemo.ToolbarsManagerDemo, MenuControl, UltraToolbarsManager> test)
         {
             // The explorer bar reads ..\Images\IG_Icon.ico from the working folder: the sample's exe folder, as
@@ -50,6 +63,12 @@ namespace ToolbarsManagerDemo.Tests
                 Assert.Equal(new[] { Properties.Resources.Menu_Tool_File, Properties.Resources.Menu_Tool_Edit, Properties.Resources.Menu_Tool_Format, Properties.Resources.Menu_Tool_Library },
                     new[] { "file_menu", "edit_menu", "format_menu", "LibraryMenu" }.Select(k => manager.Tools[k].SharedProps.Caption).ToArray());
                 Assert.Equal(Properties.Resources.New, manager.Tools["New"].SharedProps.Caption);
+                // The menus added at Load are on the toolbar strips; File drops down its tools.
+                ToolStripMenuItem file = (ToolStripMenuItem)Shown(menu, i => i.Text == Properties.Resources.Menu_Tool_File);
+                Assert.NotNull(Shown(menu, i => i.Text == Properties.Resources.Menu_Tool_Library));
+                file.ShowDropDown();
+                Assert.Contains(Properties.Resources.New, file.DropDownItems.Cast<ToolStripItem>().Select(i => i.Text));
+                file.HideDropDown();
 
                 UltraTaskPaneToolbar taskPane = (UltraTaskPaneToolbar)manager.Toolbars["TaskPane"];
                 Assert.Equal(300, taskPane.DockedContentExtent);
@@ -89,8 +108,9 @@ namespace ToolbarsManagerDemo.Tests
         {
             Run((form, menu, manager) =>
             {
-                ComboBoxTool styles = (ComboBoxTool)manager.Tools["cmbOfficeStyle"];
-                styles.SelectedIndex = styles.ValueList.ValueListItems.Cast<ValueListItem>().ToList().FindIndex(i => Equals(i.DataValue, style));
+                // The style combo on the toolbar strip picks the style.
+                ToolStripComboBox styles = (ToolStripComboBox)Shown(menu, i => i is ToolStripComboBox && ((ToolStripComboBox)i).Items.Contains(style.ToString()));
+                styles.SelectedItem = style.ToString();
                 Assert.Equal(style, manager.Style);
             });
         }

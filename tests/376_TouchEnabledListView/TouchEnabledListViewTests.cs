@@ -81,5 +81,17 @@ namespace TouchEnabledListView.Tests
             check.Checked = false;
             Assert.Equal(CheckBoxStyle.None, this.List.ViewSettingsDetails.CheckBoxStyle);
         }
+
+        [Fact]
+        public void InTheDetailsView_AClickOnAnItemsCheckBoxChecksIt()
+        {
+            this.Member<UltraCheckEditor>("chkEnableCheckBoxes").Checked = true;
+            this.Member<UltraComboEditor>("cmbViewStyle").SelectedIndex = (int)UltraListViewStyle.Details;
+            UltraListViewItem first = this.List.Items[0];
+            System.Drawing.Rectangle row = first.UIElement.Rect;
+            MouseEventArgs click = new MouseEventArgs(MouseButtons.Left, 1, row.X + 6, row.Y + row.Height / 2, 0);
+            typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.List, new object[] { click });
+            Assert.Equal(CheckState.Checked, first.CheckState);
+        }
     }
 }

@@ -29,7 +29,15 @@ public class Form1Tests
         return form;
     }
 
-    // Presses the button of the message box the form shows (it is modal) whose text is given.
+    // The texts the last message box showed (its areas' texts and its buttons').
+    static string[] shownTexts;
+
+    static System.Collections.Generic.IEnumerable<Control> All(Control parent)
+    {
+        return parent.Controls.Cast<Control>().SelectMany(c => new[] { c }.Concat(All(c)));
+    }
+
+    // Presses the button of the message box the form shows (it is modal) whose text is given (null: its default button).
     static string PressInNextMessageBox(string buttonText, Action show)
     {
         string caption = null;
@@ -41,7 +49,8 @@ public class Form1Tests
                 {
                     timer.Stop();
                     caption = f.Text;
-                    var button = f.Controls.OfType<Button>().FirstOrDefault(b => b.Text.Replace("&", "") == buttonText);
+                    shownTexts = All(f).Select(c => c.Text).Where(t => t.Length > 0).ToArray();
+                    var button = buttonText == null ? (Button)f.AcceptButton : All(f).OfType<Button>().FirstOrDefault(b => b.Text.Replace("&", "") == buttonText);
                     if (button != null)
                         button.PerformClick();
                     else
@@ -147,6 +156,25 @@ public class Form1Tests
             PressInNextMessageBox("Yes", () => Find<Infragistics.Win.Misc.UltraButton>(form, "btnShowMessageBox").PerformClick());
             Assert.Equal("The message box returned Yes.", bar.Text);
             Assert.Equal(Color.LightSeaGreen, bar.Appearance.BackColor);
+        }
+        finally { form.Close(); }
+    }
+
+    [Fact]
+    public void ShowMessageBox_ShowsHeaderPlainTextFooterAndHelp_AndEnterPressesTheDefaultButton()
+    {
+        var form = Open();
+        try
+        {
+            Find<ComboBox>(form, "cmbMsgBoxButtons").SelectedItem = MessageBoxButtons.YesNoCancel;
+            Find<ComboBox>(form, "cmbMsgBoxDefaultButton").SelectedItem = MessageBoxDefaultButton.Button2;
+            PressInNextMessageBox(null, () => Find<Infragistics.Win.Misc.UltraButton>(form, "btnShowMessageBox").PerformClick());
+            Assert.Equal("The message box returned No.", Find<UltraStatusBar>(form, "ultraStatusBar1").Text);
+            Assert.Contains("UltraMessageBoxManager", shownTexts);
+            Assert.Contains(shownTexts, t => t.StartsWith("This message box is shown by the UltraMessageBoxManager:"));
+            Assert.Contains("The footer can hold formatted text and an image.", shownTexts);
+            var buttons = new[] { "Yes", "No", "Cancel", "Help" };
+            Assert.Equal(buttons, shownTexts.Where(buttons.Contains));
         }
         finally { form.Close(); }
     }

@@ -11,8 +11,8 @@ using Infragistics.Win.UltraWinTabControl;
 using Infragistics.Win.UltraWinTree;
 using Xunit;
 
-// The stand-in tree keeps the filters it is given but builds no elements to run them on: the
-// filters' own rules are tested on elements made here.
+// The filters' own rules are tested on elements made here; the last test runs the creation
+// filters on the form's trees.
 public class FormTreeFilterSamplesTests : IDisposable
 {
     private readonly FormTreeFilterSamples form = new FormTreeFilterSamples();
@@ -139,5 +139,23 @@ public class FormTreeFilterSamplesTests : IDisposable
         filter.AfterCreateChildElements(preNode);
         Assert.Equal(45, selectable.Rect.X);
         Assert.Equal(new UIElement[] { selectable }, node.ChildElements.Cast<UIElement>().ToArray());
+    }
+
+    [Fact]
+    public void CreationFilters_TakeTheScrollbarAndTheExpansionAreasOutOfTheTrees()
+    {
+        var tabs = Find<UltraTabControl>("tabControlCreation");
+        tabs.SelectedTab = tabs.Tabs["creationBasic"];
+        var basic = Find<UltraTree>("treeCreationBasic");
+        Assert.NotNull(basic.UIElement.GetDescendant(typeof(VerticalScrollbarUIElement)));
+        Find<CheckBox>("checkBoxNoVerticalScrollbarCreationFilter").Checked = true;
+        Assert.Null(basic.UIElement.GetDescendant(typeof(VerticalScrollbarUIElement)));
+        Assert.Equal(basic.ClientSize.Width, basic.UIElement.GetDescendant(typeof(NodeClientAreaUIElement)).Rect.Width);
+
+        tabs.SelectedTab = tabs.Tabs["creationSmallIndent"];
+        var tree = Find<UltraTree>("treeCreationSmallIndent");
+        Assert.NotNull(tree.UIElement.GetDescendant(typeof(PreNodeAreaUIElement)));
+        Find<CheckBox>("checkBoxSmallIndentCreationFilter").Checked = true;
+        Assert.Null(tree.UIElement.GetDescendant(typeof(PreNodeAreaUIElement)));
     }
 }

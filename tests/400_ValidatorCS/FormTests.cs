@@ -61,6 +61,7 @@ namespace Validator_CS.Tests
                 UltraButton button = Field<UltraButton>(form, "btnValidate");
                 Assert.True(button.Enabled);
                 Field<TextBox>(form, "textBox1").Text = "filled";
+                Field<TextBox>(form, "txtNotificationMessageBox").Text = "filled";
                 button.PerformClick();
                 List<string> failed = errors.Select(e => e.Control.Name).ToList();
                 Assert.Contains("ultraTextEditor1", failed);

@@ -22,6 +22,10 @@ namespace Infragistics.Guidance.WinForms.FeatureBrowser.Data
 
         private readonly string _connectionString;
 
+        // The catalogue read from the DataSet file that the FeatureBrowserDataFile setting names
+        // (null where it is not given): Mono can't open the Jet database (no OleDb).
+        private readonly DataSet _data;
+
         private static Database _instance;
         /// <summary>
         /// The first access builds the instance, which throws FileNotFoundException if the database
@@ -44,6 +48,13 @@ namespace Infragistics.Guidance.WinForms.FeatureBrowser.Data
 
         private Database()
         {
+            string dataFile = System.Configuration.ConfigurationManager.AppSettings["FeatureBrowserDataFile"];
+            if (!string.IsNullOrEmpty(dataFile))
+            {
+                _data = new DataSet();
+                _data.ReadXml(Path.Combine(Program.ApplicationDataFolder, dataFile));
+                return;
+            }
             string path = GetVerifiedDatabaseFilePath();
             _connectionString = string.Concat("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=", path);
         }
@@ -69,6 +80,13 @@ namespace Infragistics.Guidance.WinForms.FeatureBrowser.Data
         /// </summary>
         public CategoryCollection FetchApplicationData()
         {
+            if (_data != null)
+            {
+                var fromFile = this.FetchCategories(null);
+                this.FetchSamples(null, this.FetchSubCategories(null, fromFile));
+                return fromFile;
+            }
+
             using (OleDbConnection connection = new OleDbConnection(this._connectionString))
             {
                 connection.Open();
@@ -93,6 +111,9 @@ namespace Infragistics.Guidance.WinForms.FeatureBrowser.Data
         /// </summary>
         public SampleCollection FindMatchingSamples(string searchTerms)
         {
+            if (_data != null)
+                return FindMatchingSamplesInFile(searchTerms);
+
             using (OleDbConnection connection = new OleDbConnection(this._connectionString))
             {
                 connection.Open();
@@ -116,11 +137,7 @@ namespace Infragistics.Guidance.WinForms.FeatureBrowser.Data
 
                 @"SELECT ID, DisplayName, VisibleIndex, Description FROM Categories ORDER BY VisibleIndex";
 
-            IDbCommand command = connection.CreateCommand();
-            command.CommandText = commandText;
-            command.CommandType = CommandType.Text;
-
-            using (IDataReader reader = command.ExecuteReader())
+            using (IDataReader reader = this.ExecuteReader(connection, commandText, "Categories", "VisibleIndex"))
             {
                 while (reader.Read())
                 {
@@ -149,11 +166,7 @@ namespace Infragistics.Guidance.WinForms.FeatureBrowser.Data
                   ORDER BY 
                     ParentID, VisibleIndex";
 
-            IDbCommand command = connection.CreateCommand();
-            command.CommandText = commandText;
-            command.CommandType = CommandType.Text;
-
-            using (IDataReader reader = command.ExecuteReader())
+            using (IDataReader reader = this.ExecuteReader(connection, commandText, "SubCategories", "ParentID, VisibleIndex"))
             {
                 while (reader.Read())
                 {
@@ -189,11 +202,7 @@ namespace Infragistics.Guidance.WinForms.FeatureBrowser.Data
                   ORDER BY 
                     ParentID, VisibleIndex";
 
-            IDbCommand command = connection.CreateCommand();
-            command.CommandText = commandText;
-            command.CommandType = CommandType.Text;
-
-            using (IDataReader reader = command.ExecuteReader())
+            using (IDataReader reader = this.ExecuteReader(connection, commandText, "Samples", "ParentID, VisibleIndex"))
             {
                 subcategories.FindFeaturedSamples();
 
@@ -226,6 +235,44 @@ namespace Infragistics.Guidance.WinForms.FeatureBrowser.Data
                     subCategory.Samples.Add(sample);
                 }
             }
+        }
+        #endregion
+
+        #region ExecuteReader
+        /// <summary>
+        /// The rows of the query; where the data file is read, its table (which holds the query's
+        /// columns first, in the query's order) sorted as the query orders it.
+        /// </summary>
+        private IDataReader ExecuteReader(IDbConnection connection, string commandText, string table, string sort)
+        {
+            if (_data != null)
+                return new DataView(_data.Tables[table], null, sort, DataViewRowState.CurrentRows).ToTable().CreateDataReader();
+
+            IDbCommand command = connection.CreateCommand();
+            command.CommandText = commandText;
+            command.CommandType = CommandType.Text;
+            return command.ExecuteReader();
+        }
+
+        /// <summary>
+        /// The search of PerformMatchingSamplesQuery on the data file's Samples: every term (as
+        /// BuildSampleSearchQuery keeps them) in KeyWords, Description or DisplayName, ignoring case.
+        /// </summary>
+        private SampleCollection FindMatchingSamplesInFile(string searchTerms)
+        {
+            var parameterValues = new List<string>();
+            if (BuildSampleSearchQuery(searchTerms, parameterValues) == null)
+                return null;
+
+            SampleCollection samples = new SampleCollection(8);
+            foreach (DataRow row in _data.Tables["Samples"].Select(null, "ParentID, DisplayName"))
+            {
+                string text = (row["KeyWords"] as string ?? " ") + row["Description"] + row["DisplayName"];
+                Sample sample = this._samples.FindByID((int)row["ID"]);
+                if (sample != null && parameterValues.TrueForAll(value => text.IndexOf(value.Trim('%'), StringComparison.OrdinalIgnoreCase) >= 0))
+                    samples.Add(sample);
+            }
+            return samples;
         }
         #endregion
 

@@ -9,10 +9,54 @@ namespace Infragistics.Win
 		public abstract System.Drawing.Image ImageBackground { get; set; }
 		public abstract ImageBackgroundOrigin ImageBackgroundOrigin { get; set; }
 		public abstract ImageBackgroundStyle ImageBackgroundStyle { get; set; }
-		public System.Drawing.Color BackColor { get; set; }
-		public System.Drawing.Color BackColor2 { get; set; }
-		public System.Drawing.Color BorderColor { get; set; }
-		public System.Drawing.Color ForeColor { get; set; }
+		private System.Drawing.Color backColor, backColor2, borderColor;
+
+		/// <summary>A change of these colours raises Changed (a control drawing with the appearance draws again).</summary>
+		public System.Drawing.Color BackColor
+		{
+			get { return this.backColor; }
+			set { if (this.backColor != value) { this.backColor = value; this.OnChanged(); } }
+		}
+
+		public System.Drawing.Color BackColor2
+		{
+			get { return this.backColor2; }
+			set { if (this.backColor2 != value) { this.backColor2 = value; this.OnChanged(); } }
+		}
+
+		public System.Drawing.Color BorderColor
+		{
+			get { return this.borderColor; }
+			set { if (this.borderColor != value) { this.borderColor = value; this.OnChanged(); } }
+		}
+
+		[field: NonSerialized]
+		internal event EventHandler Changed;
+
+		private void OnChanged()
+		{
+			if (this.Changed != null)
+				this.Changed(this, EventArgs.Empty);
+		}
+		private System.Drawing.Color foreColor;
+
+		/// <summary>A change raises ForeColorChanged (a control showing the appearance takes the colour).</summary>
+		public System.Drawing.Color ForeColor
+		{
+			get { return this.foreColor; }
+			set
+			{
+				if (this.foreColor == value)
+					return;
+				this.foreColor = value;
+				if (this.ForeColorChanged != null)
+					this.ForeColorChanged(this, EventArgs.Empty);
+				this.OnChanged();
+			}
+		}
+
+		[field: NonSerialized]
+		internal event EventHandler ForeColorChanged;
 		public GradientStyle BackGradientStyle { get; set; }
 		public HAlign TextHAlign { get; set; }
 

@@ -21,8 +21,11 @@ namespace Infragistics.Win
 		/// <summary>A value list given where a bindable one is asked for: the same items.</summary>
 		public static implicit operator BindableValueList(ValueList list)
 		{
-			return list == null ? null : new BindableValueList(list.ValueListItems);
+			return list == null ? null : new BindableValueList(list.ValueListItems) { Source = list };
 		}
+
+		/// <summary>The value list this one was made from (its appearances still apply).</summary>
+		internal ValueList Source { get; private set; }
 
 		/// <summary>The first item with the data value, or null.</summary>
 		public ValueListItem FindByDataValue(object dataValue)

@@ -132,14 +132,19 @@ namespace Infragistics.Win
 		/// <summary>The option set whose items the list is (its selected item is the set's checked item).</summary>
 		internal Infragistics.Win.UltraWinEditors.UltraOptionSet OptionSet { get; set; }
 
+		/// <summary>The combo editor whose items the list copies (its selected item is the combo's selected item).</summary>
+		internal Infragistics.Win.UltraWinEditors.UltraComboEditor Combo { get; set; }
+
 		/// <summary>The index of the selected item, -1 for none.</summary>
 		public int SelectedIndex
 		{
-			get { return this.OptionSet != null ? this.OptionSet.CheckedIndex : this.selectedIndex; }
+			get { return this.OptionSet != null ? this.OptionSet.CheckedIndex : this.Combo != null ? this.Combo.SelectedIndex : this.selectedIndex; }
 			set
 			{
 				if (this.OptionSet != null)
 					this.OptionSet.CheckedIndex = value;
+				else if (this.Combo != null)
+					this.Combo.SelectedIndex = value;
 				else
 					this.selectedIndex = value;
 			}

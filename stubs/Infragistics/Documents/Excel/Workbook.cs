@@ -95,7 +95,7 @@ namespace Infragistics.Documents.Excel
 				this.Save(stream);
 		}
 
-		/// <summary>ClosedXML writes the workbook: worksheets with their values, solid cell fills (ClosedXML writes no gradient fills), visibility and list validations, and the named references. Both formats are written as an Office Open XML workbook (no package here writes the older binary format).</summary>
+		/// <summary>ClosedXML writes the workbook: worksheets with their values and number formats, default column width and row heights, cell fills and charts (see WriteFillsAndCharts), visibility and validations, and the named references. Both formats are written as an Office Open XML workbook (no package here writes the older binary format).</summary>
 		public void Save(System.IO.Stream stream)
 		{
 			using (ClosedXML.Excel.XLWorkbook xl = new ClosedXML.Excel.XLWorkbook())
@@ -105,10 +105,19 @@ namespace Infragistics.Documents.Excel
 					ClosedXML.Excel.IXLWorksheet sheet = xl.AddWorksheet(worksheet.Name);
 					foreach (WorksheetRow row in worksheet.Rows)
 						foreach (System.Collections.Generic.KeyValuePair<int, WorksheetCell> cell in row.Cells.Entries)
+						{
 							sheet.Cell(row.Index + 1, cell.Key + 1).Value = ToCellValue(cell.Value.Value);
+							if (cell.Value.FormatString != null)
+								sheet.Cell(row.Index + 1, cell.Key + 1).Style.NumberFormat.Format = cell.Value.FormatString;
+						}
 					foreach (WorksheetRow row in worksheet.Rows)
 						foreach (System.Collections.Generic.KeyValuePair<int, WorksheetCell> cell in row.Cells.Entries)
 							SaveFill(sheet.Cell(row.Index + 1, cell.Key + 1), cell.Value.Fill);
+					if (worksheet.DefaultColumnWidth > 0)
+						sheet.ColumnWidth = Math.Round(worksheet.DefaultColumnWidth / 256, 2);
+					foreach (WorksheetRow row in worksheet.Rows)
+						if (row.Height >= 0)
+							sheet.Row(row.Index + 1).Height = row.Height / 20.0;
 					foreach (WorksheetTable table in worksheet.Tables)
 						SaveTable(sheet, table);
 					foreach (System.Collections.Generic.KeyValuePair<DataValidationRule, WorksheetRegion> rule in worksheet.DataValidationRules)
@@ -121,7 +130,10 @@ namespace Infragistics.Documents.Excel
 					xl.DefinedNames.Add(reference.Name, reference.Formula.TrimStart('='));
 				if (xl.Worksheets.Count == 0)
 					xl.AddWorksheet("Sheet1");
-				xl.SaveAs(stream);
+				System.IO.MemoryStream saved = new System.IO.MemoryStream();
+				xl.SaveAs(saved);
+				this.WriteFillsAndCharts(saved);
+				saved.WriteTo(stream);
 			}
 		}
 
@@ -194,12 +206,107 @@ namespace Infragistics.Documents.Excel
 			return Load(workbook);
 		}
 
-		/// <summary>A solid fill becomes the cell's background color (its tint is not written: ClosedXML takes none for a plain color).</summary>
+		/// <summary>A filled cell gets a solid fill of its first color, so that ClosedXML writes the cell with a style of its own; WriteFillsAndCharts then writes the whole fill.</summary>
 		private static void SaveFill(ClosedXML.Excel.IXLCell cell, CellFill fill)
 		{
 			CellFillPattern pattern = fill as CellFillPattern;
-			if (pattern != null && pattern.PatternStyle == FillPatternStyle.Solid && pattern.BackgroundColorInfo != null)
-				cell.Style.Fill.BackgroundColor = ClosedXML.Excel.XLColor.FromColor(pattern.BackgroundColorInfo.GetResolvedColor(null));
+			CellFillLinearGradient linear = fill as CellFillLinearGradient;
+			CellFillRectangularGradient rectangular = fill as CellFillRectangularGradient;
+			WorkbookColorInfo first = pattern != null && pattern.PatternStyle != FillPatternStyle.None ? pattern.BackgroundColorInfo ?? pattern.PatternColorInfo
+				: linear != null ? linear.Color1 : rectangular != null ? rectangular.Color1 : null;
+			if (first != null)
+				cell.Style.Fill.BackgroundColor = ClosedXML.Excel.XLColor.FromColor(first.GetResolvedColor(null));
+		}
+
+		/// <summary>The Open XML SDK writes each filled cell's fill into the saved workbook (ClosedXML has no tint for a plain color and no gradient fills):
+		/// a pattern with its style, pattern (foreground) color and background color, or a linear or rectangular (path) gradient, colors with their tints;
+		/// and each worksheet's charts (see WorksheetChartWriter).</summary>
+		private void WriteFillsAndCharts(System.IO.MemoryStream saved)
+		{
+			using (DocumentFormat.OpenXml.Packaging.SpreadsheetDocument document = DocumentFormat.OpenXml.Packaging.SpreadsheetDocument.Open(saved, true))
+			{
+				DocumentFormat.OpenXml.Packaging.WorkbookPart workbookPart = document.WorkbookPart;
+				DocumentFormat.OpenXml.Spreadsheet.Stylesheet styles = workbookPart.WorkbookStylesPart.Stylesheet;
+				System.Collections.Generic.Dictionary<string, uint> formats = new System.Collections.Generic.Dictionary<string, uint>();
+				foreach (DocumentFormat.OpenXml.Spreadsheet.Sheet sheet in workbookPart.Workbook.Sheets.Elements<DocumentFormat.OpenXml.Spreadsheet.Sheet>())
+				{
+					// The blank sheet written for a workbook without worksheets has nothing to add.
+					if (!this.worksheets.Exists(sheet.Name.Value))
+						continue;
+					Worksheet worksheet = this.worksheets[sheet.Name.Value];
+					DocumentFormat.OpenXml.Packaging.WorksheetPart part = (DocumentFormat.OpenXml.Packaging.WorksheetPart)workbookPart.GetPartById(sheet.Id.Value);
+					System.Collections.Generic.Dictionary<string, DocumentFormat.OpenXml.Spreadsheet.Cell> cells = new System.Collections.Generic.Dictionary<string, DocumentFormat.OpenXml.Spreadsheet.Cell>();
+					foreach (DocumentFormat.OpenXml.Spreadsheet.Cell cell in part.Worksheet.Descendants<DocumentFormat.OpenXml.Spreadsheet.Cell>())
+						cells[cell.CellReference.Value] = cell;
+					WorksheetChartWriter.Write(part, worksheet);
+					foreach (WorksheetRow row in worksheet.Rows)
+						foreach (System.Collections.Generic.KeyValuePair<int, WorksheetCell> entry in row.Cells.Entries)
+						{
+							DocumentFormat.OpenXml.Spreadsheet.Fill fill = ToFill(entry.Value.Fill);
+							DocumentFormat.OpenXml.Spreadsheet.Cell cell;
+							if (fill == null || !cells.TryGetValue(ClosedXML.Excel.XLHelper.GetColumnLetterFromNumber(entry.Key + 1) + (row.Index + 1), out cell))
+								continue;
+							uint style = cell.StyleIndex != null ? cell.StyleIndex.Value : 0;
+							string key = style + fill.OuterXml;
+							uint format;
+							if (!formats.TryGetValue(key, out format))
+							{
+								styles.Fills.AppendChild(fill);
+								styles.Fills.Count = (uint)styles.Fills.ChildElements.Count;
+								DocumentFormat.OpenXml.Spreadsheet.CellFormat cellFormat = (DocumentFormat.OpenXml.Spreadsheet.CellFormat)styles.CellFormats.ChildElements[(int)style].CloneNode(true);
+								cellFormat.FillId = styles.Fills.Count - 1;
+								cellFormat.ApplyFill = true;
+								styles.CellFormats.AppendChild(cellFormat);
+								styles.CellFormats.Count = (uint)styles.CellFormats.ChildElements.Count;
+								formats[key] = format = styles.CellFormats.Count - 1;
+							}
+							cell.StyleIndex = format;
+						}
+				}
+				styles.Save();
+			}
+		}
+
+		private static DocumentFormat.OpenXml.Spreadsheet.Fill ToFill(CellFill fill)
+		{
+			CellFillPattern pattern = fill as CellFillPattern;
+			CellFillLinearGradient linear = fill as CellFillLinearGradient;
+			CellFillRectangularGradient rectangular = fill as CellFillRectangularGradient;
+			if (pattern != null && pattern.PatternStyle != FillPatternStyle.None)
+			{
+				DocumentFormat.OpenXml.Spreadsheet.PatternFill patternFill = new DocumentFormat.OpenXml.Spreadsheet.PatternFill { PatternType = DocumentFormat.OpenXml.Spreadsheet.PatternValues.Solid };
+				// A solid fill shows its pattern color; a fill made of one color shows that color.
+				patternFill.AppendChild(ToColor(new DocumentFormat.OpenXml.Spreadsheet.ForegroundColor(), pattern.PatternColorInfo ?? pattern.BackgroundColorInfo));
+				if (pattern.BackgroundColorInfo != null)
+					patternFill.AppendChild(ToColor(new DocumentFormat.OpenXml.Spreadsheet.BackgroundColor(), pattern.BackgroundColorInfo));
+				return new DocumentFormat.OpenXml.Spreadsheet.Fill(patternFill);
+			}
+			DocumentFormat.OpenXml.Spreadsheet.GradientFill gradient;
+			if (linear != null)
+				gradient = new DocumentFormat.OpenXml.Spreadsheet.GradientFill(ToStop(0, linear.Color1), ToStop(1, linear.Color2)) { Degree = linear.Angle };
+			else if (rectangular != null)
+				gradient = new DocumentFormat.OpenXml.Spreadsheet.GradientFill(ToStop(0, rectangular.Color1), ToStop(1, rectangular.Color2))
+				{
+					Type = DocumentFormat.OpenXml.Spreadsheet.GradientValues.Path,
+					Left = rectangular.Left, Top = rectangular.Top, Right = rectangular.Right, Bottom = rectangular.Bottom,
+				};
+			else
+				return null;
+			return new DocumentFormat.OpenXml.Spreadsheet.Fill(gradient);
+		}
+
+		private static DocumentFormat.OpenXml.Spreadsheet.GradientStop ToStop(double position, WorkbookColorInfo colorInfo)
+		{
+			return new DocumentFormat.OpenXml.Spreadsheet.GradientStop(ToColor(new DocumentFormat.OpenXml.Spreadsheet.Color(), colorInfo)) { Position = position };
+		}
+
+		/// <summary>The color as ARGB hex, with its tint where it has one.</summary>
+		private static T ToColor<T>(T color, WorkbookColorInfo colorInfo) where T : DocumentFormat.OpenXml.Spreadsheet.ColorType
+		{
+			color.Rgb = colorInfo.GetResolvedColor(null).ToArgb().ToString("X8");
+			if (colorInfo.Tint.HasValue && colorInfo.Tint.Value != 0)
+				color.Tint = colorInfo.Tint.Value;
+			return color;
 		}
 
 		/// <summary>A table with its style; its columns' sort conditions sort its rows and their filters become the table's filters.</summary>

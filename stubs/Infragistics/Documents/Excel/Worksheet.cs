@@ -44,14 +44,13 @@ namespace Infragistics.Documents.Excel
 			return new WorksheetRegion(this, firstRow, firstColumn, lastRow, lastColumn);
 		}
 
-		/// <summary>The default column width and its unit, as set.</summary>
+		/// <summary>The default column width in 256ths of the width of a '0' of the default font (Excel's column width unit); 0: Excel's default.</summary>
 		public double DefaultColumnWidth { get; set; }
-		internal WorksheetColumnWidthUnit DefaultColumnWidthUnit { get; private set; }
 
+		/// <summary>A width in pixels is the pixels less 5 of padding, over the 7-pixel '0' of the default font (11 point Calibri).</summary>
 		public void SetDefaultColumnWidth(double value, WorksheetColumnWidthUnit units)
 		{
-			this.DefaultColumnWidth = value;
-			this.DefaultColumnWidthUnit = units;
+			this.DefaultColumnWidth = System.Math.Round((value - 5) / 7 * 256);
 		}
 
 		private Infragistics.Documents.Excel.Sorting.WorksheetSortSettings sortSettings;

@@ -51,6 +51,12 @@ namespace Infragistics.Documents.Excel
 			get { return this.cellFormat != null ? this.cellFormat.Fill : null; }
 		}
 
+		/// <summary>The Excel number format set on the cell's format, or null.</summary>
+		internal string FormatString
+		{
+			get { return this.cellFormat != null ? this.cellFormat.FormatString : null; }
+		}
+
 		public string GetText()
 		{
 			return this.Value == null ? string.Empty : this.Value.ToString();

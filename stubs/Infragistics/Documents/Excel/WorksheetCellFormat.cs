@@ -5,6 +5,9 @@ namespace Infragistics.Documents.Excel
 	{
 		public CellFill Fill { get; set; }
 
+		/// <summary>The Excel number format of the cell (null: General), as the grid's exporter gives it.</summary>
+		internal string FormatString { get; set; }
+
 		public IWorkbookFont Font
 		{
 			get { return null; }

@@ -17,7 +17,7 @@ namespace Infragistics.Win.FormattedLinkLabel
 		/// <summary>The link's target.</summary>
 		public string LinkRef { get; private set; }
 
-		/// <summary>Whether the link is opened after the handlers ran (kept as set; the stand-in opens nothing).</summary>
+		/// <summary>Whether the link is opened after the handlers ran (a handler clears it to keep the label from opening the link).</summary>
 		public bool OpenLink { get; set; } = true;
 	}
 }

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a panel laying out its controls by grid-bag constraints (a plain panel here: the controls keep the bounds they are given; the constraints and preferred sizes are kept).
+// Stand-in for the vendor control library (not its code): a panel laying out its controls by grid-bag constraints.
 using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
@@ -7,6 +7,12 @@ using Infragistics.Win.Layout;
 
 namespace Infragistics.Win.Misc
 {
+	/// <summary>
+	/// Each constrained control sits in the cell (or cells) of its origin and span. A column is as wide as its widest control's preferred
+	/// width plus insets (a row as high); space left over (or missing) is shared by the columns and rows in proportion to their weights
+	/// (the largest weight of their controls), evenly where no weight is set and the panel expands to fit. In its cell, less its insets,
+	/// a control fills as its Fill says, else keeps its preferred size and sits where its Anchor points.
+	/// </summary>
 	public class UltraGridBagLayoutPanel : Panel, ISupportInitialize
 	{
 		private readonly Dictionary<Control, GridBagConstraint> constraints = new Dictionary<Control, GridBagConstraint>();
@@ -18,6 +24,96 @@ namespace Infragistics.Win.Misc
 		public void SetGridBagConstraint(Control control, GridBagConstraint constraint)
 		{
 			this.constraints[control] = constraint;
+			this.PerformLayout();
+		}
+
+		/// <summary>The size a control without a set preferred size had when it was first laid out.</summary>
+		private readonly Dictionary<Control, Size> naturalSizes = new Dictionary<Control, Size>();
+
+		protected override void OnLayout(LayoutEventArgs levent)
+		{
+			base.OnLayout(levent);
+			List<Control> items = new List<Control>();
+			foreach (Control control in this.Controls)
+				if (control.Visible && this.constraints.ContainsKey(control))
+					items.Add(control);
+			if (items.Count == 0)
+				return;
+			int columns = 0, rows = 0;
+			foreach (Control control in items)
+			{
+				GridBagConstraint c = this.constraints[control];
+				columns = System.Math.Max(columns, System.Math.Max(0, c.OriginX) + System.Math.Max(1, c.SpanX));
+				rows = System.Math.Max(rows, System.Math.Max(0, c.OriginY) + System.Math.Max(1, c.SpanY));
+			}
+			int[] widths = new int[columns], heights = new int[rows];
+			float[] weightsX = new float[columns], weightsY = new float[rows];
+			foreach (Control control in items)
+			{
+				GridBagConstraint c = this.constraints[control];
+				Size size = this.PreferredSizeOf(control);
+				int x = System.Math.Max(0, c.OriginX), y = System.Math.Max(0, c.OriginY);
+				int spanX = System.Math.Max(1, c.SpanX), spanY = System.Math.Max(1, c.SpanY);
+				for (int i = x; i < x + spanX; i++)
+					widths[i] = System.Math.Max(widths[i], (size.Width + c.Insets.Left + c.Insets.Right) / spanX);
+				for (int i = y; i < y + spanY; i++)
+					heights[i] = System.Math.Max(heights[i], (size.Height + c.Insets.Top + c.Insets.Bottom) / spanY);
+				weightsX[x + spanX - 1] = System.Math.Max(weightsX[x + spanX - 1], c.WeightX);
+				weightsY[y + spanY - 1] = System.Math.Max(weightsY[y + spanY - 1], c.WeightY);
+			}
+			Rectangle area = this.DisplayRectangle;
+			Share(widths, weightsX, area.Width, this.ExpandToFitWidth);
+			Share(heights, weightsY, area.Height, this.ExpandToFitHeight);
+			foreach (Control control in items)
+			{
+				GridBagConstraint c = this.constraints[control];
+				int x = System.Math.Max(0, c.OriginX), y = System.Math.Max(0, c.OriginY);
+				Rectangle cell = new Rectangle(area.X + Sum(widths, 0, x), area.Y + Sum(heights, 0, y), Sum(widths, x, System.Math.Max(1, c.SpanX)), Sum(heights, y, System.Math.Max(1, c.SpanY)));
+				cell = new Rectangle(cell.X + c.Insets.Left, cell.Y + c.Insets.Top, System.Math.Max(0, cell.Width - c.Insets.Left - c.Insets.Right), System.Math.Max(0, cell.Height - c.Insets.Top - c.Insets.Bottom));
+				Size size = this.PreferredSizeOf(control);
+				int width = c.Fill == FillType.Both || c.Fill == FillType.Horizontal ? cell.Width : System.Math.Min(size.Width, cell.Width);
+				int height = c.Fill == FillType.Both || c.Fill == FillType.Vertical ? cell.Height : System.Math.Min(size.Height, cell.Height);
+				string anchor = c.Anchor.ToString();
+				int left = anchor.EndsWith("West") ? cell.X : anchor.EndsWith("East") ? cell.Right - width : cell.X + (cell.Width - width) / 2;
+				int top = anchor.StartsWith("North") ? cell.Y : anchor.StartsWith("South") ? cell.Bottom - height : cell.Y + (cell.Height - height) / 2;
+				control.SetBounds(left, top, width, height);
+			}
+		}
+
+		private Size PreferredSizeOf(Control control)
+		{
+			Size size;
+			if (this.preferredSizes.TryGetValue(control, out size))
+				return size;
+			if (!this.naturalSizes.TryGetValue(control, out size))
+				this.naturalSizes[control] = size = control.Size;
+			return size;
+		}
+
+		/// <summary>Gives the space left over (or takes the space missing) to the sizes in proportion to the weights; evenly without weights, where the panel expands to fit.</summary>
+		private static void Share(int[] sizes, float[] weights, int available, bool expand)
+		{
+			int extra = available - Sum(sizes, 0, sizes.Length);
+			float total = 0;
+			foreach (float weight in weights)
+				total += weight;
+			if (extra == 0 || (total <= 0 && !expand && extra > 0))
+				return;
+			int given = 0;
+			for (int i = 0; i < sizes.Length; i++)
+			{
+				int share = i == sizes.Length - 1 && total <= 0 ? extra - given : (int)(extra * (total > 0 ? weights[i] / total : 1f / sizes.Length));
+				given += share;
+				sizes[i] = System.Math.Max(0, sizes[i] + share);
+			}
+		}
+
+		private static int Sum(int[] sizes, int from, int count)
+		{
+			int sum = 0;
+			for (int i = from; i < from + count && i < sizes.Length; i++)
+				sum += sizes[i];
+			return sum;
 		}
 
 		/// <summary>The constraint set for the control, else null.</summary>
@@ -30,6 +126,7 @@ namespace Infragistics.Win.Misc
 		public void SetPreferredSize(Control control, Size size)
 		{
 			this.preferredSizes[control] = size;
+			this.PerformLayout();
 		}
 
 		public Size GetPreferredSize(Control control)

@@ -12,6 +12,14 @@ namespace Infragistics.Win.Misc
         }
 
         public UltraPanelClientArea ClientArea { get; private set; }
+
+        /// <summary>The client area takes the panel's size at once, also while layout is suspended, so the controls anchored in it keep the margins the designer gave them.</summary>
+        protected override void OnSizeChanged(System.EventArgs e)
+        {
+            base.OnSizeChanged(e);
+            if (ClientArea != null && ClientArea.Dock == DockStyle.Fill)
+                ClientArea.Bounds = DisplayRectangle;
+        }
         /// <summary>The name of the style set of the loaded style library the panel takes its look from.</summary>
         public string StyleSetName { get; set; }
         public Appearance ClientAreaAppearance { get; set; } = new Appearance();

@@ -7,7 +7,12 @@ using Infragistics.Win.UltraWinEditors;
 
 namespace Infragistics.Win.Misc
 {
-	/// <summary>Validate checks each control's settings (required, condition) and raises ValidationError for a control that fails; it shows nothing itself.</summary>
+	/// <summary>
+	/// Checks each control's settings (required, condition) on its trigger: when the control is validated on leaving it (Default,
+	/// OnValidating), when its value changes (OnPropertyValueChanged), or only by Validate (Programmatic). A control that fails raises
+	/// ValidationError, then is told of as its notification action says (Default: an error image beside it; message box, balloon tip, sound,
+	/// or nothing), shows the error appearance's colours until it is valid again, and keeps the focus where RetainFocusOnError is set.
+	/// </summary>
 	public class UltraValidator : Component, ISupportInitialize
 	{
 		private readonly Dictionary<Control, ValidationSettings> settings = new Dictionary<Control, ValidationSettings>();
@@ -33,6 +38,7 @@ namespace Infragistics.Win.Misc
 			{
 				vs = new ValidationSettings();
 				this.settings[control] = vs;
+				this.Watch(control);
 			}
 			return vs;
 		}
@@ -42,7 +48,39 @@ namespace Infragistics.Win.Misc
 			if (validationSettings == null)
 				this.settings.Remove(control);
 			else
+			{
 				this.settings[control] = validationSettings;
+				this.Watch(control);
+			}
+			if (validationSettings == null)
+				this.ShowValid(control);
+		}
+
+		private readonly HashSet<Control> watched = new HashSet<Control>();
+		private readonly Dictionary<Control, System.Drawing.Color[]> colorsBeforeError = new Dictionary<Control, System.Drawing.Color[]>();
+		private ErrorProvider errorImages;
+		private System.Windows.Forms.ToolTip balloon;
+
+		/// <summary>The control is validated on leaving it and on a change of its value (its ValueChanged, else TextChanged), as the trigger says.</summary>
+		private void Watch(Control control)
+		{
+			if (!this.watched.Add(control))
+				return;
+			control.Validating += (sender, e) =>
+			{
+				if (this.ValidationTrigger == ValidationTrigger.Default || this.ValidationTrigger == ValidationTrigger.OnValidating)
+					e.Cancel = !this.Check(control, true);
+			};
+			EventHandler changed = (sender, e) =>
+			{
+				if (this.ValidationTrigger == ValidationTrigger.OnPropertyValueChanged && this.settings.ContainsKey(control))
+					this.Check(control, false);
+			};
+			System.Reflection.EventInfo valueChanged = control.GetType().GetEvent("ValueChanged");
+			if (valueChanged != null && valueChanged.EventHandlerType == typeof(EventHandler))
+				valueChanged.AddEventHandler(control, changed);
+			else
+				control.TextChanged += changed;
 		}
 
 		public void Validate()
@@ -53,22 +91,81 @@ namespace Infragistics.Win.Misc
 
 		public void Validate(Control control)
 		{
+			this.Check(control, false);
+		}
+
+		/// <summary>Validates the control; a failure raises ValidationError and notifies. Returns whether the focus may leave the control.</summary>
+		private bool Check(Control control, bool leaving)
+		{
 			ValidationSettings vs;
 			if (!this.settings.TryGetValue(control, out vs))
-				return;
+				return true;
 			object value = ValueOf(control);
 			bool empty = value == null || value is DBNull || (value is string && ((string)value).Length == 0);
 			bool valid = empty ? !vs.IsRequired : Meets(vs.Condition, value);
-			if (!valid && this.ValidationError != null)
+			if (valid)
 			{
-				NotificationSettings ns = new NotificationSettings
-				{
-					Action = vs.NotificationSettings.Action,
-					Caption = vs.NotificationSettings.Caption,
-					Text = vs.NotificationSettings.Text,
-				};
-				this.ValidationError(this, new ValidationErrorEventArgs { Control = control, NotificationSettings = ns, RetainFocus = vs.RetainFocusOnError });
+				this.ShowValid(control);
+				return true;
 			}
+			NotificationSettings ns = new NotificationSettings
+			{
+				Action = vs.NotificationSettings.Action,
+				Caption = vs.NotificationSettings.Caption,
+				Text = vs.NotificationSettings.Text ?? (empty ? "A value is required." : "The value is not valid."),
+			};
+			ValidationErrorEventArgs args = new ValidationErrorEventArgs { Control = control, NotificationSettings = ns, RetainFocus = vs.RetainFocusOnError };
+			if (this.ValidationError != null)
+				this.ValidationError(this, args);
+			this.ShowError(control, args.NotificationSettings);
+			return !(leaving && args.RetainFocus);
+		}
+
+		/// <summary>The error appearance's colours on the control, and the notification its action names.</summary>
+		private void ShowError(Control control, NotificationSettings ns)
+		{
+			if (!this.colorsBeforeError.ContainsKey(control))
+				this.colorsBeforeError[control] = new[] { control.BackColor, control.ForeColor };
+			System.Drawing.Color[] before = this.colorsBeforeError[control];
+			control.BackColor = this.ErrorAppearance.BackColor.IsEmpty ? before[0] : this.ErrorAppearance.BackColor;
+			control.ForeColor = this.ErrorAppearance.ForeColor.IsEmpty ? before[1] : this.ErrorAppearance.ForeColor;
+			string caption = ns.Caption ?? string.Empty;
+			switch (ns.Action)
+			{
+				case NotificationAction.None:
+					break;
+				case NotificationAction.MessageBox:
+					MessageBox.Show(control.FindForm(), ns.Text, caption, MessageBoxButtons.OK, MessageBoxIcon.Error);
+					break;
+				case NotificationAction.BalloonTip:
+					if (this.balloon == null)
+						this.balloon = new System.Windows.Forms.ToolTip { IsBalloon = true, ToolTipIcon = ToolTipIcon.Error };
+					this.balloon.ToolTipTitle = caption;
+					this.balloon.Show(ns.Text, control, control.Width / 2, control.Height, 5000);
+					break;
+				case NotificationAction.SoundOnly:
+					System.Media.SystemSounds.Beep.Play();
+					break;
+				default:
+					if (this.errorImages == null)
+						this.errorImages = new ErrorProvider { BlinkStyle = ErrorBlinkStyle.NeverBlink };
+					this.errorImages.SetError(control, ns.Text);
+					break;
+			}
+		}
+
+		/// <summary>A valid control gets its own colours back and loses its error image.</summary>
+		private void ShowValid(Control control)
+		{
+			System.Drawing.Color[] before;
+			if (this.colorsBeforeError.TryGetValue(control, out before))
+			{
+				control.BackColor = before[0];
+				control.ForeColor = before[1];
+				this.colorsBeforeError.Remove(control);
+			}
+			if (this.errorImages != null)
+				this.errorImages.SetError(control, string.Empty);
 		}
 
 		private static object ValueOf(Control control)

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): shows styled message boxes; here a plain message box.
+// Stand-in for the vendor control library (not its code): shows message boxes with header, formatted text, footer, help and default button.
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraMessageBox
@@ -21,13 +21,11 @@ namespace Infragistics.Win.UltraMessageBox
 		public Appearance Appearance { get; } = new Appearance();
 		public DefaultableBoolean UseOsThemes { get; set; }
 
-		/// <summary>Shows the message box the info describes (a plain message box) and gives the button pressed.</summary>
+		/// <summary>Shows the message box the info describes (see UltraMessageBoxDialog) and gives the button pressed.</summary>
 		public DialogResult ShowMessageBox(UltraMessageBoxInfo info)
 		{
-			string text = info.TextFormatted ?? info.Text;
-			return this.ContainingControl != null
-				? MessageBox.Show(this.ContainingControl, text, info.Caption, info.Buttons, info.Icon)
-				: MessageBox.Show(text, info.Caption, info.Buttons, info.Icon);
+			using (UltraMessageBoxDialog dialog = new UltraMessageBoxDialog(info, this.Appearance, this.ButtonAlignment))
+				return this.ContainingControl != null ? dialog.ShowDialog(this.ContainingControl) : dialog.ShowDialog();
 		}
 
 		public static DialogResult Show(string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon)

@@ -12,7 +12,7 @@ namespace Infragistics.Win.UltraWinCalcManager
 
 		void ISupportInitialize.EndInit()
 		{
-			Recalculate();
+			AutoRecalculate();
 		}
 
 		public UltraCalcManager()
@@ -25,7 +25,7 @@ namespace Infragistics.Win.UltraWinCalcManager
 				container.Add(this);
 		}
 
-		/// <summary>The form or control whose controls' formulas the manager evaluates (the stand-in only keeps it).</summary>
+		/// <summary>The form or control whose controls' formulas the manager evaluates (its grids' column formulas too).</summary>
 		public System.Windows.Forms.Control ContainingControl
 		{
 			get { return containingControl; }
@@ -35,7 +35,7 @@ namespace Infragistics.Win.UltraWinCalcManager
 				// The form's own Load handlers give the controls their formulas; the results follow.
 				System.Windows.Forms.Form form = value as System.Windows.Forms.Form;
 				if (form != null)
-					form.Load += (sender, e) => Recalculate();
+					form.Load += (sender, e) => AutoRecalculate();
 			}
 		}
 
@@ -62,82 +62,235 @@ namespace Infragistics.Win.UltraWinCalcManager
 			Watch(control);
 		}
 
-		/// <summary>When the manager recalculates (kept as set; control formulas follow their controls' changes, grid formulas are computed on ReCalc).</summary>
+		/// <summary>When the manager recalculates: Manual only on ReCalc; otherwise also when the form loads, a control's text changes, a grid binds, a grid's data or cells change or a column gets a formula.</summary>
 		public CalcFrequency CalcFrequency { get; set; }
 
 		private readonly System.Collections.Generic.List<Infragistics.Win.UltraWinGrid.UltraGrid> grids = new System.Collections.Generic.List<Infragistics.Win.UltraWinGrid.UltraGrid>();
 
 		internal void AddGrid(Infragistics.Win.UltraWinGrid.UltraGrid grid)
 		{
-			if (!grids.Contains(grid))
-				grids.Add(grid);
+			if (grids.Contains(grid))
+				return;
+			grids.Add(grid);
+			grid.AfterCellUpdate += (sender, e) => AutoRecalculate();
+		}
+
+		/// <summary>A grid's rows, data or column formulas changed: its formulas (and those reading them) follow unless the frequency is Manual.</summary>
+		internal void OnGridChanged(Infragistics.Win.UltraWinGrid.UltraGrid grid)
+		{
+			AutoRecalculate();
+		}
+
+		/// <summary>The grids whose formulas the manager evaluates: those whose CalcManager it is, and the grids under the ContainingControl (which get it as their CalcManager).</summary>
+		private System.Collections.Generic.List<Infragistics.Win.UltraWinGrid.UltraGrid> Grids()
+		{
+			if (containingControl != null)
+				FindGrids(containingControl);
+			return new System.Collections.Generic.List<Infragistics.Win.UltraWinGrid.UltraGrid>(grids);
+		}
+
+		private void FindGrids(System.Windows.Forms.Control parent)
+		{
+			foreach (System.Windows.Forms.Control child in parent.Controls)
+			{
+				Infragistics.Win.UltraWinGrid.UltraGrid grid = child as Infragistics.Win.UltraWinGrid.UltraGrid;
+				if (grid != null && grid.CalcManager == null)
+					grid.CalcManager = this;
+				FindGrids(child);
+			}
+		}
+
+		private void AutoRecalculate()
+		{
+			if (CalcFrequency != CalcFrequency.Manual)
+				Recalculate();
 		}
 
 		/// <summary>
-		/// Recalculates every formula: the controls' and, for each grid whose CalcManager this is, each
-		/// row's cells of the columns of the first band that have a formula, whose references [Key]
-		/// take the numbers of the row's cells (evaluated by ClosedXML, as the controls' formulas are).
-		/// A formula with a reference that is not a number of the row is left uncomputed.
+		/// Recalculates every formula: the controls' and, for each grid (see Grids), each row's cells of
+		/// the columns that have a formula (evaluated by ClosedXML, as the controls' formulas are).
 		/// </summary>
 		public void ReCalc()
 		{
 			Recalculate();
-			for (int pass = 0; pass < 10 && RecalculateGrids(); pass++)
-			{
-			}
 		}
 
+		/// <summary>Gives the cells of each grid's formula columns their results; true when one changed.</summary>
 		private bool RecalculateGrids()
 		{
 			bool changed = false;
-			foreach (Infragistics.Win.UltraWinGrid.UltraGrid grid in grids)
+			foreach (Infragistics.Win.UltraWinGrid.UltraGrid grid in Grids())
 			{
-				if (grid.DataSource == null || grid.DisplayLayout.Bands.Count == 0)
+				if (grid.DataSource == null || !System.Linq.Enumerable.Any(grid.DisplayLayout.Bands, b => System.Linq.Enumerable.Any(b.Columns, c => !string.IsNullOrWhiteSpace(c.Formula))))
 					continue;
-				foreach (Infragistics.Win.UltraWinGrid.UltraGridColumn column in grid.DisplayLayout.Bands[0].Columns)
+				if (RecalculateRows(grid.Rows))
 				{
-					if (string.IsNullOrWhiteSpace(column.Formula))
-						continue;
-					foreach (Infragistics.Win.UltraWinGrid.UltraGridRow row in grid.Rows)
-					{
-						bool resolved;
-						// [//name]: a named reference (or another value the manager knows), then [Key]: the row's cell.
-						string expression = ResolveReferences(column.Formula, out resolved);
-						expression = System.Text.RegularExpressions.Regex.Replace(expression, @"\[([^\]/]+)\]", match =>
-						{
-							Infragistics.Win.UltraWinGrid.UltraGridColumn source = grid.DisplayLayout.Bands[0].Columns[match.Groups[1].Value.Trim()];
-							object value = source == null ? null : row.Cells[source].Value;
-							if (value == null || value is DBNull || value is string || value is bool || !(value is IConvertible))
-							{
-								resolved = false;
-								return "0";
-							}
-							return Convert.ToDouble(value, System.Globalization.CultureInfo.InvariantCulture).ToString("R", System.Globalization.CultureInfo.InvariantCulture);
-						});
-						if (!resolved)
-							continue;
-						object result = Evaluate(expression);
-						if (!(result is double))
-							continue;
-						object current = row.Cells[column].Value;
-						if (current is IConvertible && !(current is string) && !(current is DBNull) && Convert.ToDouble(current, System.Globalization.CultureInfo.InvariantCulture) == (double)result)
-							continue;
-						row.Cells[column].Value = result;
-						changed = true;
-					}
+					changed = true;
+					grid.Invalidate();
 				}
 			}
 			return changed;
 		}
 
+		/// <summary>Evaluates the band's formula columns for each row, top to bottom (so [Column(-1)] reads the row above's result), then the child rows.</summary>
+		private bool RecalculateRows(Infragistics.Win.UltraWinGrid.RowsCollection rows)
+		{
+			bool changed = false;
+			System.Collections.Generic.List<Infragistics.Win.UltraWinGrid.UltraGridRow> list = new System.Collections.Generic.List<Infragistics.Win.UltraWinGrid.UltraGridRow>(rows);
+			if (list.Count == 0)
+				return false;
+			Infragistics.Win.UltraWinGrid.UltraGridBand band = list[0].Band;
+			foreach (Infragistics.Win.UltraWinGrid.UltraGridColumn column in band.Columns)
+			{
+				if (string.IsNullOrWhiteSpace(column.Formula))
+					continue;
+				for (int i = 0; i < list.Count; i++)
+				{
+					bool resolved;
+					string expression = ResolveReferences(column.Formula, out resolved);
+					expression = ResolveColumnReferences(expression, band, list, i, ref resolved);
+					object result = resolved ? Evaluate(Prepare(expression)) : null;
+					if (result is double && SetCellValue(list[i].Cells[column], (double)result))
+						changed = true;
+				}
+			}
+			foreach (Infragistics.Win.UltraWinGrid.UltraGridRow row in list)
+				foreach (Infragistics.Win.UltraWinGrid.RowsCollection childRows in row.ChildRowsCollections)
+					if (RecalculateRows(childRows))
+						changed = true;
+			return changed;
+		}
+
+		/// <summary>Writes the result into the cell in its field's type (a bound field of a number type), unless the cell holds it already.</summary>
+		private static bool SetCellValue(Infragistics.Win.UltraWinGrid.UltraGridCell cell, double result)
+		{
+			object current = cell.Value;
+			if (current is IConvertible && !(current is string) && !(current is DBNull) && !(current is bool) && Convert.ToDouble(current, System.Globalization.CultureInfo.InvariantCulture) == result)
+				return false;
+			Type type = cell.Column.Property == null ? typeof(double) : cell.Column.DataType;
+			type = Nullable.GetUnderlyingType(type) ?? type;
+			object value = result;
+			if (type != typeof(double) && typeof(IConvertible).IsAssignableFrom(type) && type != typeof(string) && type != typeof(object))
+				value = Convert.ChangeType(result, type, System.Globalization.CultureInfo.InvariantCulture);
+			if (Equals(value, current))
+				return false;
+			cell.Value = value;
+			return true;
+		}
+
+		/// <summary>
+		/// Replaces the column references of a grid formula: [Key] is the cell of the row (at index), [Key(-1)] of
+		/// the row that many rows above or below (#REF! past either end, which IsError detects), [Key(*)] all the
+		/// rows' cells; with no row (index -1, a summary) [Key] is all the rows' cells, as a list of numbers for
+		/// functions such as sum, average, max and min. A cell holding no number leaves resolved false.
+		/// </summary>
+		private static string ResolveColumnReferences(string expression, Infragistics.Win.UltraWinGrid.UltraGridBand band, System.Collections.Generic.List<Infragistics.Win.UltraWinGrid.UltraGridRow> rows, int index, ref bool resolved)
+		{
+			bool all = true;
+			string result = System.Text.RegularExpressions.Regex.Replace(expression, @"\[([^\]/]+)\]", match =>
+			{
+				string key = match.Groups[1].Value.Trim();
+				string offset = null;
+				System.Text.RegularExpressions.Match relative = System.Text.RegularExpressions.Regex.Match(key, @"^(.*?)\s*\(\s*(\*|[+-]?\d+)\s*\)$");
+				if (relative.Success)
+				{
+					key = relative.Groups[1].Value;
+					offset = relative.Groups[2].Value;
+				}
+				if (!band.Columns.Exists(key) || (index < 0 && offset != null && offset != "*"))
+				{
+					all = false;
+					return "0";
+				}
+				Infragistics.Win.UltraWinGrid.UltraGridColumn column = band.Columns[key];
+				if (index < 0 || offset == "*")
+					return NumberList(rows, column);
+				int target = index + (offset == null ? 0 : int.Parse(offset, System.Globalization.CultureInfo.InvariantCulture));
+				if (target < 0 || target >= rows.Count)
+					return "#REF!";
+				double number;
+				if (!TryGetCellNumber(rows[target].Cells[column].Value, out number))
+				{
+					all = false;
+					return "0";
+				}
+				return number.ToString("R", System.Globalization.CultureInfo.InvariantCulture);
+			});
+			resolved &= all;
+			return result;
+		}
+
+		/// <summary>The numbers the rows' cells of the column hold, as "1,2,3" ({""} when there are none: sum and count give 0, average an error).</summary>
+		private static string NumberList(System.Collections.Generic.IEnumerable<Infragistics.Win.UltraWinGrid.UltraGridRow> rows, Infragistics.Win.UltraWinGrid.UltraGridColumn column)
+		{
+			System.Collections.Generic.List<string> numbers = new System.Collections.Generic.List<string>();
+			foreach (Infragistics.Win.UltraWinGrid.UltraGridRow row in rows)
+			{
+				double number;
+				if (TryGetCellNumber(row.Cells[column].Value, out number))
+					numbers.Add(number.ToString("R", System.Globalization.CultureInfo.InvariantCulture));
+			}
+			return numbers.Count == 0 ? "{\"\"}" : string.Join(",", numbers);
+		}
+
+		private static bool TryGetCellNumber(object value, out double number)
+		{
+			number = 0;
+			if (value == null || value is DBNull || value is string || value is bool || value is DateTime || !(value is IConvertible))
+				return false;
+			number = Convert.ToDouble(value, System.Globalization.CultureInfo.InvariantCulture);
+			return true;
+		}
+
+		/// <summary>The value of a summary's formula over the rows (their cells' numbers for [Key], other references as in any formula): a number, text, true/false, an error value, or null when a reference does not resolve.</summary>
+		internal object EvaluateSummary(string formula, System.Collections.Generic.List<Infragistics.Win.UltraWinGrid.UltraGridRow> rows, Infragistics.Win.UltraWinGrid.UltraGridBand band)
+		{
+			if (string.IsNullOrWhiteSpace(formula))
+				return null;
+			bool resolved;
+			string expression = ResolveReferences(formula, out resolved);
+			expression = ResolveColumnReferences(expression, band, rows, -1, ref resolved);
+			if (!resolved)
+				return null;
+			expression = Prepare(expression);
+			if (expression == null)
+				return null;
+			ClosedXML.Excel.XLCellValue value;
+			try
+			{
+				value = ClosedXML.Excel.XLWorkbook.EvaluateExpr(expression);
+			}
+			catch (Exception)
+			{
+				return new Infragistics.Win.CalcEngine.UltraCalcErrorValue(Infragistics.Win.CalcEngine.UltraCalcErrorCode.Value);
+			}
+			if (value.IsError)
+			{
+				ClosedXML.Excel.XLError error = value.GetError();
+				Infragistics.Win.CalcEngine.UltraCalcErrorCode code = error == ClosedXML.Excel.XLError.DivisionByZero ? Infragistics.Win.CalcEngine.UltraCalcErrorCode.Div
+					: error == ClosedXML.Excel.XLError.CellReference ? Infragistics.Win.CalcEngine.UltraCalcErrorCode.Reference
+					: error == ClosedXML.Excel.XLError.NoValueAvailable ? Infragistics.Win.CalcEngine.UltraCalcErrorCode.NA
+					: error == ClosedXML.Excel.XLError.NumberInvalid ? Infragistics.Win.CalcEngine.UltraCalcErrorCode.Num
+					: error == ClosedXML.Excel.XLError.NameNotRecognized ? Infragistics.Win.CalcEngine.UltraCalcErrorCode.Name
+					: error == ClosedXML.Excel.XLError.NullValue ? Infragistics.Win.CalcEngine.UltraCalcErrorCode.Null
+					: Infragistics.Win.CalcEngine.UltraCalcErrorCode.Value;
+				return new Infragistics.Win.CalcEngine.UltraCalcErrorValue(code);
+			}
+			return Evaluate(expression);
+		}
+
 		private readonly System.Collections.Generic.HashSet<System.Windows.Forms.Control> watched = new System.Collections.Generic.HashSet<System.Windows.Forms.Control>();
 		private bool calculating;
 
-		// A change of a control's text gives every formula its new result.
+		// A change of a control's text or value (its ValueChanged event, where it has one) gives every formula its new result.
 		private void Watch(System.Windows.Forms.Control control)
 		{
-			if (watched.Add(control))
-				control.TextChanged += (sender, e) => Recalculate();
+			if (!watched.Add(control))
+				return;
+			control.TextChanged += (sender, e) => AutoRecalculate();
+			System.Reflection.EventInfo valueChanged = control.GetType().GetEvent("ValueChanged");
+			if (valueChanged != null && valueChanged.EventHandlerType == typeof(EventHandler))
+				valueChanged.AddEventHandler(control, new EventHandler((sender, e) => AutoRecalculate()));
 		}
 
 		/// <summary>
@@ -154,7 +307,7 @@ namespace Infragistics.Win.UltraWinCalcManager
 			try
 			{
 				// Totals of totals: repeat while a result changes.
-				for (int pass = 0; pass < 10 && RecalculateOnce(); pass++)
+				for (int pass = 0; pass < 10 && (RecalculateGrids() | RecalculateOnce()); pass++)
 				{
 				}
 			}
@@ -175,20 +328,27 @@ namespace Infragistics.Win.UltraWinCalcManager
 				string expression = ResolveReferences(pair.Value.Formula, out resolved);
 				if (!resolved)
 					continue;
-				// The calc manager's formulas allow a space between a function's name and its
-				// parenthesis ("sum ( ... )"); Excel's grammar does not.
-				expression = System.Text.RegularExpressions.Regex.Replace(expression, @"(?<=[A-Za-z_])\s+\(", "(");
-				if (!EvaluateUserDefinedFunctions(ref expression))
-					continue;
-				object result = Evaluate(expression);
+				object result = Evaluate(Prepare(expression));
 				if (result == null)
 					continue;
+				if (result is double)
+					results[pair.Key] = (double)result;
 				FormatValueEventArgs args = new FormatValueEventArgs(pair.Key, new Infragistics.Win.CalcEngine.UltraCalcValue(result), Convert.ToString(result, System.Globalization.CultureInfo.CurrentCulture));
 				OnFormatValue(args);
 				if (SetValue(pair.Key, pair.Value, args.Value))
 					changed = true;
 			}
 			return changed;
+		}
+
+		/// <summary>The last number each control's formula gave (what [//alias] reads, before FormatValue formats it for the control).</summary>
+		private readonly System.Collections.Generic.Dictionary<System.Windows.Forms.Control, double> results = new System.Collections.Generic.Dictionary<System.Windows.Forms.Control, double>();
+
+		/// <summary>The expression as ClosedXML reads it: no space between a function's name and its parenthesis ("sum ( ... )", which the calc manager's formulas allow), calls of registered functions replaced by their results; null when such a call gives an error.</summary>
+		private string Prepare(string expression)
+		{
+			expression = System.Text.RegularExpressions.Regex.Replace(expression, @"(?<=[A-Za-z_])\s+\(", "(");
+			return EvaluateUserDefinedFunctions(ref expression) ? expression : null;
 		}
 
 		private readonly System.Collections.Generic.Dictionary<string, Infragistics.Win.CalcEngine.UltraCalcFunction> userDefinedFunctions = new System.Collections.Generic.Dictionary<string, Infragistics.Win.CalcEngine.UltraCalcFunction>(StringComparer.OrdinalIgnoreCase);
@@ -235,6 +395,8 @@ namespace Infragistics.Win.UltraWinCalcManager
 		/// <summary>The expression's value by ClosedXML (a number, text or boolean), or null for an error, a blank or an expression it cannot read.</summary>
 		private static object Evaluate(string expression)
 		{
+			if (expression == null)
+				return null;
 			ClosedXML.Excel.XLCellValue value;
 			try
 			{
@@ -273,7 +435,7 @@ namespace Infragistics.Win.UltraWinCalcManager
 			{
 				bool resolved;
 				string expression = ResolveReferences(reference.Formula, out resolved);
-				return resolved ? Evaluate(expression) : null;
+				return resolved ? Evaluate(Prepare(expression)) : null;
 			}
 			finally
 			{
@@ -298,8 +460,8 @@ namespace Infragistics.Win.UltraWinCalcManager
 
 		/// <summary>
 		/// The text a reference [//...] stands for in a formula: a named reference's number; a grid's
-		/// column over all rows, "grid/band/column(*)", as the list of its numbers ("1,2,3", for functions
-		/// such as sum, average, max and min); or the number a control with a formula holds.
+		/// column over all rows of its band, "grid/band/column" or "grid/band/column(*)", as the list of its
+		/// numbers ("1,2,3", for functions such as sum, average, max and min); or the number a control holds.
 		/// </summary>
 		private bool TryResolveReference(string reference, out string text)
 		{
@@ -313,28 +475,23 @@ namespace Infragistics.Win.UltraWinCalcManager
 				text = ((double)value).ToString("R", System.Globalization.CultureInfo.InvariantCulture);
 				return true;
 			}
-			System.Text.RegularExpressions.Match range = System.Text.RegularExpressions.Regex.Match(reference, @"^([^/]+)/([^/]+)/([^/(]+)\(\*\)$");
+			System.Text.RegularExpressions.Match range = System.Text.RegularExpressions.Regex.Match(reference, @"^([^/]+)/([^/]+)/([^/(]+?)\s*(\(\*\))?$");
 			if (range.Success)
 			{
-				foreach (Infragistics.Win.UltraWinGrid.UltraGrid grid in this.grids)
+				foreach (Infragistics.Win.UltraWinGrid.UltraGrid grid in this.Grids())
 				{
-					if (grid.Name != range.Groups[1].Value || grid.DataSource == null || grid.DisplayLayout.Bands.Count == 0)
+					if (grid.Name != range.Groups[1].Value || grid.DataSource == null)
 						continue;
-					Infragistics.Win.UltraWinGrid.UltraGridBand band = grid.DisplayLayout.Bands[0];
-					Infragistics.Win.UltraWinGrid.UltraGridColumn column = band.Columns[range.Groups[3].Value];
-					if (column == null || !string.Equals(band.Key, range.Groups[2].Value, StringComparison.OrdinalIgnoreCase))
-						return false;
-					System.Collections.Generic.List<string> numbers = new System.Collections.Generic.List<string>();
-					foreach (Infragistics.Win.UltraWinGrid.UltraGridRow row in grid.Rows)
+					foreach (Infragistics.Win.UltraWinGrid.UltraGridBand band in grid.DisplayLayout.Bands)
 					{
-						object value = row.Cells[column].Value;
-						if (value is IConvertible && !(value is string) && !(value is bool) && !(value is DBNull))
-							numbers.Add(Convert.ToDouble(value, System.Globalization.CultureInfo.InvariantCulture).ToString("R", System.Globalization.CultureInfo.InvariantCulture));
+						if (!string.Equals(band.Key, range.Groups[2].Value, StringComparison.OrdinalIgnoreCase) || !band.Columns.Exists(range.Groups[3].Value))
+							continue;
+						System.Collections.Generic.List<Infragistics.Win.UltraWinGrid.UltraGridRow> rows = new System.Collections.Generic.List<Infragistics.Win.UltraWinGrid.UltraGridRow>();
+						CollectRows(grid.Rows, band, rows);
+						text = NumberList(rows, band.Columns[range.Groups[3].Value]);
+						return true;
 					}
-					if (numbers.Count == 0)
-						return false;
-					text = string.Join(",", numbers);
-					return true;
+					return false;
 				}
 				return false;
 			}
@@ -345,6 +502,19 @@ namespace Infragistics.Win.UltraWinCalcManager
 			return true;
 		}
 
+		/// <summary>The band's rows under the rows (a grid's column reference "grid/band/column" reads them all).</summary>
+		private static void CollectRows(Infragistics.Win.UltraWinGrid.RowsCollection rows, Infragistics.Win.UltraWinGrid.UltraGridBand band, System.Collections.Generic.List<Infragistics.Win.UltraWinGrid.UltraGridRow> found)
+		{
+			foreach (Infragistics.Win.UltraWinGrid.UltraGridRow row in rows)
+			{
+				if (row.Band == band)
+					found.Add(row);
+				else
+					foreach (Infragistics.Win.UltraWinGrid.RowsCollection childRows in row.ChildRowsCollections)
+						CollectRows(childRows, band, found);
+			}
+		}
+
 		private bool TryGetNumber(string reference, out double number)
 		{
 			number = 0;
@@ -352,6 +522,9 @@ namespace Infragistics.Win.UltraWinCalcManager
 			{
 				if (reference != (string.IsNullOrEmpty(pair.Value.Alias) ? pair.Key.Name : pair.Value.Alias))
 					continue;
+				// A control with a formula gives the formula's number, not the text FormatValue made of it.
+				if (!string.IsNullOrWhiteSpace(pair.Value.Formula) && results.TryGetValue(pair.Key, out number))
+					return true;
 				System.Reflection.PropertyInfo property = pair.Key.GetType().GetProperty(string.IsNullOrEmpty(pair.Value.PropertyName) ? "Text" : pair.Value.PropertyName, System.Type.EmptyTypes);
 				object value = property == null ? null : property.GetValue(pair.Key, null);
 				if (value is string)

@@ -165,14 +165,14 @@ namespace Infragistics.Win.UltraWinDataSource
 			return this.Band.Key;
 		}
 
-		// IBindingList / IList: a read-only list; rows come and go through SetCount.
+		// IBindingList / IList: rows come and go through SetCount and Add; a bound grid's add row adds one through AddNew.
 		event ListChangedEventHandler IBindingList.ListChanged
 		{
 			add { this.listChanged += value; }
 			remove { this.listChanged -= value; }
 		}
 
-		bool IBindingList.AllowNew { get { return false; } }
+		bool IBindingList.AllowNew { get { return this.Band.DataSource.AllowAdd && !this.Band.DataSource.ReadOnly; } }
 		bool IBindingList.AllowEdit { get { return true; } }
 		bool IBindingList.AllowRemove { get { return false; } }
 		bool IBindingList.SupportsChangeNotification { get { return true; } }
@@ -181,7 +181,19 @@ namespace Infragistics.Win.UltraWinDataSource
 		bool IBindingList.IsSorted { get { return false; } }
 		PropertyDescriptor IBindingList.SortProperty { get { return null; } }
 		ListSortDirection IBindingList.SortDirection { get { return ListSortDirection.Ascending; } }
-		object IBindingList.AddNew() { throw new NotSupportedException(); }
+		/// <summary>Adds an empty row where the data source's RowAdding handler puts it (at the end unless it says otherwise; null when it cancels); bound lists are told of it.</summary>
+		object IBindingList.AddNew()
+		{
+			RowAddingEventArgs e = this.Band.DataSource.OnRowAdding(this.rows.Count);
+			if (e.Cancel)
+				return null;
+			UltraDataRow row = new UltraDataRow(this);
+			int index = Math.Max(0, Math.Min(this.rows.Count, e.Index));
+			this.rows.Insert(index, row);
+			if (this.listChanged != null)
+				this.listChanged(this, new ListChangedEventArgs(ListChangedType.ItemAdded, index));
+			return row;
+		}
 		void IBindingList.AddIndex(PropertyDescriptor property) { }
 		void IBindingList.ApplySort(PropertyDescriptor property, ListSortDirection direction) { throw new NotSupportedException(); }
 		int IBindingList.Find(PropertyDescriptor property, object key) { throw new NotSupportedException(); }

@@ -29,6 +29,14 @@ namespace Infragistics.Win.UltraWinDataSource
 		/// <summary>Raised once for each row a SetCount creates, after all of that collection's rows exist.</summary>
 		public event InitializeDataRowEventHandler InitializeDataRow;
 		public event System.EventHandler<RowAddingEventArgs> RowAdding;
+
+		internal RowAddingEventArgs OnRowAdding(int index)
+		{
+			RowAddingEventArgs e = new RowAddingEventArgs { Index = index };
+			if (this.RowAdding != null)
+				this.RowAdding(this, e);
+			return e;
+		}
 		public event System.EventHandler<RowDeletingEventArgs> RowDeleting;
 		public event System.EventHandler<CellDataUpdatingEventArgs> CellDataUpdating;
 

@@ -16,7 +16,24 @@ namespace Infragistics.Win.UltraWinDock
 
 		public Guid Id { get; private set; }
 		public string Key { get; set; }
-		public string Text { get; set; }
+		private string text;
+
+		/// <summary>The pane's caption; a change redraws the caption and tab that show it.</summary>
+		public string Text
+		{
+			get { return this.text; }
+			set
+			{
+				this.text = value;
+				foreach (DockableControlPane pane in this.ControlPanes)
+					if (pane.DockableWindow != null)
+						pane.DockableWindow.Invalidate();
+				UltraDockManager manager = this.Manager;
+				WindowDockingArea area = manager != null ? manager.GetAreaControl(this.DockAreaPane) : null;
+				if (area != null)
+					area.Invalidate();
+			}
+		}
 		public Size Size { get; set; }
 
 		public DockablePaneSettings Settings

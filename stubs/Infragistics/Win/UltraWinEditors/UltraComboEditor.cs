@@ -25,6 +25,33 @@ namespace Infragistics.Win.UltraWinEditors
 		{
 			this.OwnButtons();
 			this.items.ValueListProvider = () => this.ValueList;
+			this.autoSuggest = new AutoSuggestList(this, this.ItemTexts, () => this.AutoCompleteMode, () => this.AutoSuggestFilterMode, () => this.givenList, (text, typed) =>
+			{
+				this.Text = text;
+				base.SelectionStart = typed;
+				base.SelectionLength = text.Length - typed;
+			});
+		}
+
+		private readonly AutoSuggestList autoSuggest;
+
+		/// <summary>The list given to ValueList (its highlight appearance formats the suggestions).</summary>
+		private ValueList givenList;
+
+		private System.Collections.Generic.IList<string> ItemTexts()
+		{
+			System.Collections.Generic.List<string> texts = new System.Collections.Generic.List<string>();
+			foreach (ValueListItem item in this.items)
+				texts.Add(item.DisplayText ?? string.Empty);
+			return texts;
+		}
+
+		/// <summary>Typed text is completed and suggested as AutoCompleteMode and AutoSuggestFilterMode say.</summary>
+		protected override void OnKeyPress(KeyPressEventArgs e)
+		{
+			base.OnKeyPress(e);
+			if (!e.Handled && this.autoSuggest.KeyPress(e.KeyChar, base.Text, base.SelectionStart, base.SelectionLength))
+				e.Handled = true;
 		}
 		private int selectedIndex = -1;
 		private object dataSource;
@@ -95,6 +122,7 @@ namespace Infragistics.Win.UltraWinEditors
 			set
 			{
 				// A list given to the editor: its items become the editor's items.
+				this.givenList = value == null ? null : value.Source;
 				this.items.Clear();
 				if (value != null)
 					foreach (ValueListItem item in value.ValueListItems)
@@ -324,7 +352,8 @@ namespace Infragistics.Win.UltraWinEditors
 
 		private void Select(int index)
 		{
-			if (index == this.selectedIndex)
+			// The same index of a refilled list may show another item: only the same text is no change.
+			if (index == this.selectedIndex && base.Text == (index < 0 ? string.Empty : this.items[index].DisplayText))
 				return;
 			this.selectedIndex = index;
 			base.Text = index < 0 ? string.Empty : this.items[index].DisplayText;
@@ -360,7 +389,14 @@ namespace Infragistics.Win.UltraWinEditors
 
 		protected override void OnKeyDown(KeyEventArgs e)
 		{
-			this.SyncList();
+			if (this.autoSuggest.KeyDown(e.KeyCode))
+			{
+				e.Handled = true;
+				return;
+			}
+			// While typing completes, refilling the list (which selects the list's item) would move the caret.
+			if (!this.autoSuggest.Active || e.KeyCode == Keys.F4 || e.Alt)
+				this.SyncList();
 			base.OnKeyDown(e);
 		}
 
@@ -432,6 +468,18 @@ namespace Infragistics.Win.UltraWinEditors
 		public void CloseEditorButtonDropDowns()
 		{
 			EditorButtonsCollection.CloseDropDowns(this.ButtonsLeft, this.ButtonsRight);
+		}
+
+		private bool buttonsShown;
+
+		/// <summary>The editor buttons show on the control (the right ones before the drop-down arrow) once it is made.</summary>
+		protected override void OnHandleCreated(EventArgs e)
+		{
+			base.OnHandleCreated(e);
+			if (this.buttonsShown)
+				return;
+			this.buttonsShown = true;
+			EditorButtonStrip.Show(this, this.ButtonsLeft, this.ButtonsRight, SystemInformation.VerticalScrollBarWidth);
 		}
 
 		private void OwnButtons()

@@ -1,5 +1,6 @@
 // Stand-in for the vendor control library (not its code): an editor that shows cells through a hosted control.
 using System.ComponentModel;
+using System.Drawing;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinEditors
@@ -17,12 +18,127 @@ namespace Infragistics.Win.UltraWinEditors
 		}
 
 		public Control ContainingControl { get; set; }
-		public Control EditingControl { get; set; }
-		public Control RenderingControl { get; set; }
+		private Control editingControl;
+		private Control renderingControl;
+		private Control editHost;
+		private Rectangle editBounds;
+		private Infragistics.Win.UltraWinGrid.UltraGridCell editCell;
+
+		/// <summary>The control hosted in a cell while it is edited; the editor keeps it off its form otherwise.</summary>
+		public Control EditingControl
+		{
+			get { return this.editingControl; }
+			set { this.editingControl = value; if (value != null) value.Visible = false; }
+		}
+
+		/// <summary>The control that draws the cells; the editor keeps it off its form.</summary>
+		public Control RenderingControl
+		{
+			get { return this.renderingControl; }
+			set { this.renderingControl = value; if (value != null) value.Visible = false; }
+		}
 		public string RenderingControlPropertyName { get; set; }
 		public string EditingControlPropertyName { get; set; }
 		public EnterEditModeMouseBehavior EnterEditModeMouseBehavior { get; set; }
 		public string Name { get; set; }
+
+		/// <summary>Draws the cell through the rendering control, which shows the value in its RenderingControlPropertyName (else the editing control's), else as its text.</summary>
+		internal void DrawCell(Graphics graphics, Rectangle bounds, object value, string text)
+		{
+			if (bounds.Width <= 0 || bounds.Height <= 0)
+				return;
+			// Without a property name of its own the rendering control takes the value where the editing control does, if it has that property.
+			string propertyName = this.RenderingControlPropertyName;
+			if (string.IsNullOrEmpty(propertyName) && !string.IsNullOrEmpty(this.EditingControlPropertyName) && TypeDescriptor.GetProperties(this.renderingControl)[this.EditingControlPropertyName] != null)
+				propertyName = this.EditingControlPropertyName;
+			SetValue(this.renderingControl, propertyName, value, text);
+			// A control lower than it was designed leaves out its text under Mono: it is drawn at its
+			// designed height and the cell shows its middle (a control over twice the cell's height: its top lines).
+			int height = System.Math.Max(bounds.Height, this.renderingControl.Height);
+			this.renderingControl.Size = new Size(bounds.Width, height);
+			using (Bitmap bitmap = new Bitmap(bounds.Width, height))
+			{
+				DrawControl(this.renderingControl, bitmap, new Rectangle(0, 0, bounds.Width, height));
+				graphics.DrawImage(bitmap, bounds, new Rectangle(0, height > 2 * bounds.Height ? 0 : (height - bounds.Height) / 2, bounds.Width, bounds.Height), GraphicsUnit.Pixel);
+			}
+		}
+
+		/// <summary>Draws the control and then its children over it, each at its place.</summary>
+		private static void DrawControl(Control control, Bitmap bitmap, Rectangle bounds)
+		{
+			control.DrawToBitmap(bitmap, bounds);
+			for (int i = control.Controls.Count - 1; i >= 0; i--)
+			{
+				Control child = control.Controls[i];
+				DrawControl(child, bitmap, new Rectangle(bounds.X + child.Left, bounds.Y + child.Top, child.Width, child.Height));
+			}
+		}
+
+		/// <summary>Hosts the editing control over the cell with the cell's value (clicking it where EnterEditModeAndClick is set); a press elsewhere on the host or a wheel turn ends the edit.</summary>
+		internal void EditCell(Control host, Rectangle bounds, Infragistics.Win.UltraWinGrid.UltraGridCell cell)
+		{
+			this.EndEdit();
+			if (this.editHost != host)
+			{
+				if (this.editHost != null)
+				{
+					this.editHost.MouseDown -= this.OnHostMouseDown;
+					this.editHost.MouseWheel -= this.OnHostMouseWheel;
+				}
+				this.editHost = host;
+				host.MouseDown += this.OnHostMouseDown;
+				host.MouseWheel += this.OnHostMouseWheel;
+			}
+			this.editBounds = bounds;
+			this.editCell = cell;
+			SetValue(this.editingControl, this.EditingControlPropertyName, cell.Value, cell.Text);
+			// At its designed height (if that is more), placed as DrawCell shows a control: centred on the cell, or from its top.
+			int height = System.Math.Max(bounds.Height, this.editingControl.Height);
+			this.editingControl.Bounds = new Rectangle(bounds.X, bounds.Y - (height > 2 * bounds.Height ? 0 : (height - bounds.Height) / 2), bounds.Width, height);
+			if (this.editingControl.Parent != host)
+				host.Controls.Add(this.editingControl);
+			this.editingControl.Visible = true;
+			this.editingControl.BringToFront();
+			this.editingControl.Focus();
+			IButtonControl button = this.editingControl as IButtonControl;
+			if (this.EnterEditModeMouseBehavior == EnterEditModeMouseBehavior.EnterEditModeAndClick && button != null)
+				button.PerformClick();
+		}
+
+		/// <summary>Hides the editing control; a value it edits through EditingControlPropertyName goes back to the cell.</summary>
+		private void EndEdit()
+		{
+			if (this.editCell == null)
+				return;
+			Infragistics.Win.UltraWinGrid.UltraGridCell cell = this.editCell;
+			this.editCell = null;
+			this.editingControl.Visible = false;
+			if (!string.IsNullOrEmpty(this.EditingControlPropertyName))
+			{
+				object value = TypeDescriptor.GetProperties(this.editingControl)[this.EditingControlPropertyName].GetValue(this.editingControl);
+				if (!Equals(value, cell.Value))
+					cell.Value = value;
+			}
+		}
+
+		private void OnHostMouseDown(object sender, MouseEventArgs e)
+		{
+			if (!this.editBounds.Contains(e.Location))
+				this.EndEdit();
+		}
+
+		private void OnHostMouseWheel(object sender, MouseEventArgs e)
+		{
+			this.EndEdit();
+		}
+
+		private static void SetValue(Control control, string propertyName, object value, string text)
+		{
+			if (string.IsNullOrEmpty(propertyName))
+				control.Text = text;
+			else
+				TypeDescriptor.GetProperties(control)[propertyName].SetValue(control, value);
+		}
 
 		public void BeginInit()
 		{

@@ -21,7 +21,32 @@ namespace Infragistics.Win.UltraWinEditors
 		public Infragistics.Win.UltraWinMaskedEdit.MaskMode MaskDisplayMode { get; set; }
 		public decimal MinValue { get; set; }
 		public decimal MaxValue { get; set; }
-		public Appearance Appearance { get; set; } = new Appearance();
+		private Appearance appearance;
+
+		/// <summary>The editor's appearance: a fore colour set on it is the colour of the text.</summary>
+		public Appearance Appearance
+		{
+			get
+			{
+				if (this.appearance == null)
+					this.Appearance = new Appearance();
+				return this.appearance;
+			}
+			set
+			{
+				if (this.appearance != null)
+					this.appearance.ForeColorChanged -= this.OnAppearanceForeColorChanged;
+				this.appearance = value ?? new Appearance();
+				this.appearance.ForeColorChanged += this.OnAppearanceForeColorChanged;
+				this.OnAppearanceForeColorChanged(this.appearance, EventArgs.Empty);
+			}
+		}
+
+		private void OnAppearanceForeColorChanged(object sender, EventArgs e)
+		{
+			if (!this.appearance.ForeColor.IsEmpty)
+				this.ForeColor = this.appearance.ForeColor;
+		}
 		private decimal value;
 
 		/// <summary>The amount (a change raises ValueChanged); it shows as the text in the FormatString's format.</summary>
@@ -40,6 +65,15 @@ namespace Infragistics.Win.UltraWinEditors
 
 		/// <summary>Raised when Value changes.</summary>
 		public event System.EventHandler ValueChanged;
+
+		/// <summary>An amount typed into the editor becomes its Value when the editor is left.</summary>
+		protected override void OnLeave(EventArgs e)
+		{
+			decimal typed;
+			if (decimal.TryParse(this.Text, System.Globalization.NumberStyles.Currency, System.Globalization.CultureInfo.CurrentCulture, out typed))
+				this.Value = typed;
+			base.OnLeave(e);
+		}
 
 		void ISupportInitialize.BeginInit()
 		{

@@ -13,7 +13,7 @@ namespace Infragistics.Win.UltraWinEditors
 
 		private FontNameEditor fontNameEditor;
 
-		/// <summary>The editor the buttons act on: a font name editor whose list holds the control's font names.</summary>
+		/// <summary>The editor the buttons act on: a font name editor whose list holds the control's font names (selecting in it selects in the control).</summary>
 		internal override EmbeddableEditorBase EditorOfButtons
 		{
 			get
@@ -24,6 +24,7 @@ namespace Infragistics.Win.UltraWinEditors
 					this.fontNameEditor.Host(this, () => this.Value, v => this.Value = v);
 					foreach (ValueListItem item in this.Items)
 						this.fontNameEditor.ValueList.ValueListItems.Add(item.DataValue, item.DisplayText);
+					this.fontNameEditor.ValueList.Combo = this;
 				}
 				return this.fontNameEditor;
 			}

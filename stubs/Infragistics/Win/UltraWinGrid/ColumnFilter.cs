@@ -9,6 +9,18 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			this.Column = column;
 			this.LogicalOperator = logicalOperator;
+			this.FilterConditions.Column = column;
+		}
+
+		/// <summary>Whether the row passes the conditions (all of them for And, one for Or; no conditions pass every row).</summary>
+		internal bool MeetsCriteria(UltraGridRow row)
+		{
+			if (this.FilterConditions.Count == 0)
+				return true;
+			foreach (FilterCondition condition in this.FilterConditions)
+				if (condition.MeetsCriteria(row) == (this.LogicalOperator == FilterLogicalOperator.Or))
+					return this.LogicalOperator == FilterLogicalOperator.Or;
+			return this.LogicalOperator != FilterLogicalOperator.Or;
 		}
 
 		public UltraGridColumn Column { get; private set; }

@@ -43,8 +43,23 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
-		/// <summary>How the filters of different columns combine (kept; the stand-in filters no rows).</summary>
+		/// <summary>How the filters of different columns combine.</summary>
 		public FilterLogicalOperator LogicalOperator { get; set; }
+
+		/// <summary>Whether the row passes the column filters that have conditions (all of them for And, one for Or).</summary>
+		internal bool MeetsCriteria(UltraGridRow row)
+		{
+			bool any = false;
+			foreach (ColumnFilter filter in this.filters.Values)
+			{
+				if (filter.FilterConditions.Count == 0)
+					continue;
+				any = true;
+				if (filter.MeetsCriteria(row) == (this.LogicalOperator == FilterLogicalOperator.Or))
+					return this.LogicalOperator == FilterLogicalOperator.Or;
+			}
+			return !any || this.LogicalOperator != FilterLogicalOperator.Or;
+		}
 
 		/// <summary>The filter of the band's column at the index.</summary>
 		public ColumnFilter this[int index]

@@ -5,14 +5,18 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class FilterConditionsCollection : System.Collections.CollectionBase
 	{
+		/// <summary>The column of the filter that holds these conditions.</summary>
+		internal UltraGridColumn Column { get; set; }
+
 		public int Add(FilterCondition condition)
 		{
+			condition.OwnerColumn = this.Column;
 			return this.List.Add(condition);
 		}
 
 		public int Add(FilterComparisionOperator comparisionOperator, object compareValue)
 		{
-			return this.List.Add(new FilterCondition(comparisionOperator, compareValue));
+			return this.Add(new FilterCondition(comparisionOperator, compareValue));
 		}
 
 		public FilterCondition this[int index]

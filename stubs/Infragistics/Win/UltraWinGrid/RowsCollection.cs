@@ -1,7 +1,8 @@
-// Stand-in for the vendor control library (not its code): the grid's rows, one for each item of the bound list.
+// Stand-in for the vendor control library (not its code): the grid's rows, one for each item of the bound list, in the order of the band's sorted columns.
 using System.Collections;
 using System.Collections.Generic;
 using System.Data;
+using System.Linq;
 
 namespace Infragistics.Win.UltraWinGrid
 {
@@ -93,19 +94,81 @@ namespace Infragistics.Win.UltraWinGrid
 
 		public UltraGridRow this[int index]
 		{
-			get { return this.GetRow(this.List[index]); }
+			get { return this.GetRow(this.SortedList[index]); }
+		}
+
+		private List<object> sortedItems;
+		private string sortedKey;
+
+		/// <summary>The list in the order of the band's sorted columns (by their cell values, descending where their indicator says; null and empty first), or the list itself where nothing is sorted or the grid leaves sorting to the code (external sort).</summary>
+		internal IList SortedList
+		{
+			get
+			{
+				IList list = this.List;
+				UltraGridBand band = this.Band;
+				if (list == null || band.SortedColumns.Count == 0 || this.grid == null || this.grid.SortsExternally(band))
+					return list;
+				string key = band.SortedColumns.Version + "/" + this.grid.ListVersion + "/" + list.Count;
+				if (this.sortedItems != null && key == this.sortedKey)
+					return this.sortedItems;
+				List<object> items = new List<object>();
+				foreach (object item in list)
+					items.Add(item);
+				IOrderedEnumerable<object> ordered = null;
+				foreach (UltraGridColumn column in band.SortedColumns)
+				{
+					UltraGridColumn sortColumn = column;
+					System.Func<object, object> value = item => this.GetRow(item).Cells[sortColumn].Value;
+					IComparer<object> comparer = Comparer<object>.Create(CompareValues);
+					bool descending = column.SortIndicator == SortIndicator.Descending;
+					ordered = ordered == null
+						? (descending ? items.OrderByDescending(value, comparer) : items.OrderBy(value, comparer))
+						: (descending ? ordered.ThenByDescending(value, comparer) : ordered.ThenBy(value, comparer));
+				}
+				this.sortedItems = ordered.ToList();
+				this.sortedKey = key;
+				return this.sortedItems;
+			}
+		}
+
+		/// <summary>Orders two cell values: null and empty first, values of one comparable type by their own order, others by their text.</summary>
+		internal static int CompareValues(object x, object y)
+		{
+			bool xEmpty = x == null || x is System.DBNull, yEmpty = y == null || y is System.DBNull;
+			if (xEmpty || yEmpty)
+				return xEmpty == yEmpty ? 0 : xEmpty ? -1 : 1;
+			if (x.GetType() == y.GetType() && x is System.IComparable)
+				return ((System.IComparable)x).CompareTo(y);
+			return string.Compare(x.ToString(), y.ToString(), System.StringComparison.CurrentCultureIgnoreCase);
+		}
+
+		/// <summary>The row's position in the collection's order.</summary>
+		internal int IndexOf(UltraGridRow row)
+		{
+			IList list = this.SortedList;
+			return list == null ? -1 : list.IndexOf(row.ListObject);
 		}
 
 		internal void Reset()
 		{
 			this.rows.Clear();
+			this.templateAddRow = null;
+			this.sortedItems = null;
+		}
+
+		/// <summary>The next use of TemplateAddRow makes a new empty add row.</summary>
+		internal void ResetTemplateAddRow()
+		{
+			this.templateAddRow = null;
 		}
 
 		public RowEnumerator GetEnumerator()
 		{
 			List<UltraGridRow> current = new List<UltraGridRow>();
-			if (this.List != null)
-				foreach (object listObject in this.List)
+			IList list = this.SortedList;
+			if (list != null)
+				foreach (object listObject in list)
 					current.Add(this.GetRow(listObject));
 			return new RowEnumerator(current.GetEnumerator());
 		}
@@ -126,7 +189,8 @@ namespace Infragistics.Win.UltraWinGrid
 			System.ComponentModel.IBindingList list = this.List as System.ComponentModel.IBindingList;
 			if (list == null || !list.AllowNew)
 				return null;
-			return this.GetRow(list.AddNew());
+			object item = list.AddNew();
+			return item == null ? null : this.GetRow(item);
 		}
 
 		private UltraGridRow GetRow(object listObject)

@@ -30,7 +30,9 @@ namespace Infragistics.Win.UltraWinGrid
 			UltraGridColumn column = this.band.Columns[key];
 			column.SortIndicator = descending ? SortIndicator.Descending : SortIndicator.Ascending;
 			column.IsGroupByColumn = groupBy;
+			this.columns.Remove(column);
 			this.columns.Add(column);
+			this.Version++;
 			return this.columns.Count - 1;
 		}
 
@@ -56,11 +58,18 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			if (this.columns.Remove(column))
 				column.SortIndicator = SortIndicator.None;
+			this.Version++;
 		}
 
-		/// <summary>Sorts the rows again by the sorted columns (the stand-in grid keeps its rows in the bound list's order).</summary>
+		/// <summary>Counts changes of the sort, so the rows know to sort again.</summary>
+		internal int Version { get; private set; }
+
+		/// <summary>Sorts the rows again by the sorted columns.</summary>
 		public void RefreshSort(bool regroup)
 		{
+			this.Version++;
+			if (this.band.Layout != null && this.band.Layout.Grid != null)
+				this.band.Layout.Grid.Invalidate();
 		}
 
 		/// <summary>Drops every sorted column; they lose their sort indicators.</summary>
@@ -69,6 +78,7 @@ namespace Infragistics.Win.UltraWinGrid
 			foreach (UltraGridColumn column in this.columns)
 				column.SortIndicator = SortIndicator.None;
 			this.columns.Clear();
+			this.Version++;
 		}
 
 		public IEnumerator<UltraGridColumn> GetEnumerator()

@@ -25,7 +25,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Adds a summary of the formula, shown at the column.</summary>
 		public SummarySettings Add(string key, string formula, SummaryPosition summaryPosition, UltraGridColumn summaryPositionColumn)
 		{
-			SummarySettings summary = new SummarySettings { Key = key, Formula = formula, SummaryPosition = summaryPosition, SummaryPositionColumn = summaryPositionColumn };
+			SummarySettings summary = new SummarySettings { Key = key, SummaryType = SummaryType.Formula, Formula = formula, SummaryPosition = summaryPosition, SummaryPositionColumn = summaryPositionColumn };
 			summary.Band = summaryPositionColumn == null ? null : summaryPositionColumn.Band;
 			this.summaries.Add(summary);
 			return summary;

@@ -29,7 +29,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public string Key { get; internal set; }
 		public SummaryPosition SummaryPosition { get; set; }
 		public UltraGridColumn SummaryPositionColumn { get; set; }
-		public SummaryDisplayAreas SummaryDisplayArea { get; set; }
+		/// <summary>Where the summary is shown (Default: where the band's or layout's override says, else below the rows; None: not shown).</summary>
+		public SummaryDisplayAreas SummaryDisplayArea { get; set; } = SummaryDisplayAreas.Default;
 		public string ToolTipText { get; set; }
 	}
 }

@@ -14,6 +14,17 @@ namespace Infragistics.Win.UltraWinGrid
 
 		public UltraCombo()
 		{
+			this.autoSuggest = new Infragistics.Win.AutoSuggestList(this, this.RowTexts, () => this.AutoCompleteMode, () => Infragistics.Win.AutoSuggestFilterMode.StartsWith, null, (text, typed) =>
+			{
+				this.typedLength = typed;
+				UltraGridRow match = null;
+				foreach (UltraGridRow row in this.Rows)
+					if (match == null && string.Equals(Convert.ToString(ItemMember(row.ListObject, this.DisplayMember)), text, StringComparison.CurrentCultureIgnoreCase))
+						match = row;
+				this.Text = text;
+				if (match != null)
+					this.SelectedRow = match;
+			});
 			// The list's layout is initialized once it is bound; the combo reports it as its own.
 			this.list.InitializeLayout += (sender, e) =>
 			{
@@ -186,6 +197,46 @@ namespace Infragistics.Win.UltraWinGrid
 		public string ValueMember { get; set; }
 		public Infragistics.Win.AutoCompleteMode AutoCompleteMode { get; set; }
 
+		private readonly Infragistics.Win.AutoSuggestList autoSuggest;
+
+		/// <summary>How much of the text was typed; the rest was appended and shows selected.</summary>
+		private int typedLength;
+
+		private System.Collections.Generic.IList<string> RowTexts()
+		{
+			System.Collections.Generic.List<string> texts = new System.Collections.Generic.List<string>();
+			foreach (UltraGridRow row in this.Rows)
+				texts.Add(Convert.ToString(ItemMember(row.ListObject, this.DisplayMember)));
+			return texts;
+		}
+
+		/// <summary>Typing into the combo completes as AutoCompleteMode says.</summary>
+		protected override void OnKeyPress(System.Windows.Forms.KeyPressEventArgs e)
+		{
+			base.OnKeyPress(e);
+			if (!e.Handled && this.autoSuggest.KeyPress(e.KeyChar, this.Text, Math.Min(this.typedLength, (this.Text ?? string.Empty).Length), int.MaxValue))
+				e.Handled = true;
+		}
+
+		protected override void OnKeyDown(System.Windows.Forms.KeyEventArgs e)
+		{
+			if (this.autoSuggest.KeyDown(e.KeyCode))
+				e.Handled = true;
+			else
+				base.OnKeyDown(e);
+		}
+
+		protected override void OnLostFocus(EventArgs e)
+		{
+			base.OnLostFocus(e);
+			this.Invalidate();
+		}
+
+		protected override bool IsInputKey(System.Windows.Forms.Keys keyData)
+		{
+			return (this.autoSuggest.IsShown && (keyData == System.Windows.Forms.Keys.Up || keyData == System.Windows.Forms.Keys.Down || keyData == System.Windows.Forms.Keys.Enter)) || base.IsInputKey(keyData);
+		}
+
 		/// <summary>Until EndInit the list keeps a data source set and binds it then (after the designer's bands are in place).</summary>
 		public void BeginInit()
 		{
@@ -204,15 +255,27 @@ namespace Infragistics.Win.UltraWinGrid
 			System.Drawing.Rectangle box = new System.Drawing.Rectangle(0, 0, this.Width - 1, this.Height - 1);
 			e.Graphics.FillRectangle(System.Drawing.SystemBrushes.Window, box);
 			e.Graphics.DrawRectangle(System.Drawing.SystemPens.ControlDark, box);
-			System.Windows.Forms.TextRenderer.DrawText(e.Graphics, this.Text, this.Font, new System.Drawing.Rectangle(2, 0, this.Width - 20, this.Height), this.ForeColor, System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.Left);
+			System.Windows.Forms.TextRenderer.DrawText(e.Graphics, this.Text, this.Font, new System.Drawing.Rectangle(2, 0, this.Width - 20, this.Height), this.ForeColor, System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.Left | System.Windows.Forms.TextFormatFlags.NoPadding);
+			string text = this.Text ?? string.Empty;
+			if (this.Focused && this.typedLength < text.Length)
+			{
+				// The appended part of a completed text shows selected.
+				System.Windows.Forms.TextFormatFlags flags = System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.Left | System.Windows.Forms.TextFormatFlags.NoPadding;
+				int x = 2 + System.Windows.Forms.TextRenderer.MeasureText(e.Graphics, text.Substring(0, this.typedLength), this.Font, this.Size, flags).Width;
+				System.Drawing.Rectangle selected = new System.Drawing.Rectangle(x, 2, System.Windows.Forms.TextRenderer.MeasureText(e.Graphics, text.Substring(this.typedLength), this.Font, this.Size, flags).Width, this.Height - 4);
+				e.Graphics.FillRectangle(System.Drawing.SystemBrushes.Highlight, selected);
+				System.Windows.Forms.TextRenderer.DrawText(e.Graphics, text.Substring(this.typedLength), this.Font, selected, System.Drawing.SystemColors.HighlightText, flags);
+			}
 			System.Windows.Forms.ControlPaint.DrawComboButton(e.Graphics, this.Width - 18, 1, 17, this.Height - 2, System.Windows.Forms.ButtonState.Flat);
 		}
 
 		/// <summary>A click drops down the rows' display texts; picking one selects its row.</summary>
 		protected override void OnMouseDown(System.Windows.Forms.MouseEventArgs e)
 		{
-			if (e.Button != System.Windows.Forms.MouseButtons.Left)
+			// Where typing completes, a click on the text takes the focus for typing; the arrow drops the list down.
+			if (e.Button != System.Windows.Forms.MouseButtons.Left || (this.autoSuggest.Active && e.X < this.Width - 18))
 			{
+				this.Focus();
 				base.OnMouseDown(e);
 				return;
 			}

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a data grid: binds to a list (columns from its fields, one row per item, child bands from list fields) and raises its layout, row, selection, activation and error events; drawn plainly as text lines of its rows, a click activates and selects (cells, or columns by their headers).
+// Stand-in for the vendor control library (not its code): a data grid: binds to a list (columns from its fields, one row per item, child bands from list fields) and raises its layout, row, selection, activation and error events; drawn plainly as text lines of its rows, a click activates and selects (cells, or columns by their headers), edits a cell (written back to the list), expands a row by its indicator, sorts by a header and filters by a header drop-down or the filter row.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -94,6 +94,9 @@ namespace Infragistics.Win.UltraWinGrid
 				this.DoubleClickRow(this, new DoubleClickRowEventArgs { Row = cell.Row, RowArea = RowArea.CellArea });
 			if (cell != null && cell.Row.Band.RowEditTemplate != null)
 				cell.Row.ShowEditTemplate();
+			// A double click on a cell not being edited expands or collapses its row.
+			else if (cell != null && !cell.IsInEditMode && this.ShowsExpansionIndicator(cell.Row))
+				cell.Row.Expanded = !cell.Row.Expanded;
 		}
 		public event EventHandler<CancelableRowEventArgs> BeforeRowExpanded;
 		public event EventHandler<BeforeRowFilterChangedEventArgs> BeforeRowFilterChanged;
@@ -117,7 +120,7 @@ namespace Infragistics.Win.UltraWinGrid
 		public event EventHandler<DoubleClickRowEventArgs> DoubleClickRow;
 		public event BeforeSummaryDialogEventHandler BeforeSummaryDialog;
 
-		/// <summary>The calculation manager that evaluates the grid's column formulas (on its ReCalc).</summary>
+		/// <summary>The calculation manager that evaluates the grid's column formulas and formula summaries.</summary>
 		public Infragistics.Win.UltraWinCalcManager.UltraCalcManager CalcManager
 		{
 			get { return this.calcManager; }
@@ -153,6 +156,10 @@ namespace Infragistics.Win.UltraWinGrid
 					if (this.BeforeSummaryDialog != null)
 						this.BeforeSummaryDialog(this, e);
 				}
+				else if (this.FilterButtonRect(header.Column, bounds.Value).HasValue && this.FilterButtonRect(header.Column, bounds.Value).Value.Contains(point))
+					this.ShowFilterDropDown(header.Column, bounds.Value);
+				else if (this.GetHeaderClickAction(header.Band) == HeaderClickAction.SortSingle || this.GetHeaderClickAction(header.Band) == HeaderClickAction.SortMulti || this.SortsExternally(header.Band))
+					this.SortByHeader(header.Column, (Control.ModifierKeys & Keys.Control) != 0);
 				else if (this.displayLayout.Override.SelectTypeCol == SelectType.Single && !(this.selected.Columns.Count == 1 && this.selected.Columns[0] == header)
 					&& !this.OnBeforeSelectChange(new BeforeSelectChangeEventArgs(typeof(ColumnHeader))))
 				{
@@ -177,7 +184,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>
 		/// Performs the cell navigation actions: the active cell moves to the first or last cell of the grid's top rows, to the next or
 		/// previous cell of its row (on into the next or previous row at either end), or to its column's cell in the row above or below.
-		/// Returns whether the active cell moved; the stand-in performs no other action.
+		/// Returns whether the active cell moved. The clipboard and undo actions and entering and leaving edit mode are performed too.
 		/// </summary>
 		public bool PerformAction(UltraGridAction action)
 		{
@@ -197,6 +204,10 @@ namespace Infragistics.Win.UltraWinGrid
 			// Entering edit mode on the active cell asks BeforeEnterEditMode first; a cancel keeps the cell out of edit mode.
 			if (action == UltraGridAction.EnterEditMode)
 			{
+				// A shown cell that takes edits gets its edit control (a check box cell isn't toggled by this).
+				UltraGridCell editable = this.activeCell;
+				if (editable != null && !editable.IsInEditMode && editable.CanEnterEditMode && !(editable.EditorResolved is CheckEditor) && editable.Column.Style != ColumnStyle.Button && this.GetCellRect(editable) != null)
+					return this.BeginCellEdit(editable, null);
 				CancelEventArgs enter = new CancelEventArgs();
 				if (this.activeCell != null && this.BeforeEnterEditMode != null)
 					this.BeforeEnterEditMode(this, enter);
@@ -205,6 +216,11 @@ namespace Infragistics.Win.UltraWinGrid
 				if (entered && !this.activeCell.IsInEditMode && this.activeCell.EnterEditMode() && this.AfterEnterEditMode != null)
 					this.AfterEnterEditMode(this, EventArgs.Empty);
 				return entered;
+			}
+			if (action == UltraGridAction.ExitEditMode && this.editControl != null)
+			{
+				this.EndCellEdit(true);
+				return true;
 			}
 			if (action == UltraGridAction.ExitEditMode)
 			{
@@ -307,10 +323,20 @@ namespace Infragistics.Win.UltraWinGrid
 					this.activeRow = value;
 					return;
 				}
+				// Leaving a row writes its changes (UltraGridRow.Update); a child row made active shows under its expanded parents.
+				UltraGridRow previous = this.ActiveRow;
+				if (previous != null && previous.HasPendingUpdate)
+				{
+					previous.HasPendingUpdate = false;
+					previous.Update();
+				}
 				this.activeRow = value;
+				this.Invalidate();
 				if (value == null)
 					return;
-				if (this.currencyManager != null && value.ParentCollection == this.rows && this.currencyManager.Position != value.Index)
+				value.ExpandAncestors();
+				this.ScrollRowIntoView(value);
+				if (this.currencyManager != null && value.ParentCollection == this.rows && value.ListObject != null && this.currencyManager.Position != value.Index)
 					this.currencyManager.Position = value.Index;
 				if (this.EventManager.IsEnabled(GridEventIds.AfterRowActivate) && this.AfterRowActivate != null)
 					this.AfterRowActivate(this, EventArgs.Empty);
@@ -343,14 +369,18 @@ namespace Infragistics.Win.UltraWinGrid
 				this.currencyManager.PositionChanged += this.OnCurrencyManagerPositionChanged;
 		}
 
-		/// <summary>Where the layout offers an add row, raises InitializeTemplateAddRow for a row of no list object (its cells keep what is set).</summary>
+		/// <summary>Where the layout offers an add row, raises InitializeTemplateAddRow for the rows' template add row, a row of no list object (its cells keep what is set and go to the row a first edit adds).</summary>
 		private void InitializeTemplateRow()
 		{
-			AllowAddNew allowAddNew = this.displayLayout.Bands[0].Override.AllowAddNew != AllowAddNew.No ? this.displayLayout.Bands[0].Override.AllowAddNew : this.displayLayout.Override.AllowAddNew;
-			if (this.list == null || allowAddNew == AllowAddNew.No || this.InitializeTemplateAddRow == null)
+			this.InitializeTemplateRow(this.rows);
+		}
+
+		private void InitializeTemplateRow(RowsCollection rows)
+		{
+			UltraGridRow templateRow = rows.TemplateAddRow;
+			if (rows.List == null || templateRow == null || this.InitializeTemplateAddRow == null)
 				return;
-			UltraGridRow templateRow = new UltraGridRow(this, null) { ParentCollection = this.rows };
-			foreach (UltraGridColumn column in this.displayLayout.Bands[0].Columns)
+			foreach (UltraGridColumn column in rows.Band.Columns)
 				if (column.DefaultCellValue != null)
 					templateRow.Cells[column].Value = column.DefaultCellValue;
 			this.InitializeTemplateAddRow(this, new InitializeTemplateAddRowEventArgs(templateRow));
@@ -429,6 +459,11 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>A reset of the bound list rebuilds the rows (the selection is dropped) and raises InitializeRow for them.</summary>
 		private void OnListChanged(object sender, ListChangedEventArgs e)
 		{
+			// The calc manager's formulas follow the list's changes.
+			if (this.calcManager != null)
+				this.calcManager.OnGridChanged(this);
+			if (e.ListChangedType != ListChangedType.ItemChanged)
+				this.ListVersion++;
 			if (e.ListChangedType != ListChangedType.Reset)
 				return;
 			this.rows.Reset();
@@ -478,7 +513,12 @@ namespace Infragistics.Win.UltraWinGrid
 					if (e.Cancel)
 						return;
 				}
+				this.EndCellEdit(true);
 				this.activeCell = value;
+				// The active row follows the active cell.
+				if (value != null)
+					this.ActiveRow = value.Row;
+				this.Invalidate();
 				if (value != null && this.AfterCellActivate != null)
 					this.AfterCellActivate(this, EventArgs.Empty);
 			}
@@ -660,6 +700,8 @@ namespace Infragistics.Win.UltraWinGrid
 			this.BindCurrencyManager();
 			this.SyncUIElement();
 			this.Invalidate();
+			if (this.calcManager != null)
+				this.calcManager.OnGridChanged(this);
 		}
 
 		/// <summary>Set by the grid when an editor took the last key press; cleared when a header edit ends.</summary>
@@ -872,7 +914,7 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.Font.Height + 6; }
 		}
 
-		/// <summary>The lines shown, top to bottom: a RowsCollection stands for the caption line of its band, an UltraGridRow for a row.</summary>
+		/// <summary>The lines shown, top to bottom: a RowsCollection stands for the caption line of its band, an UltraGridRow for a row, a List&lt;SummaryValue&gt; for a summary line.</summary>
 		private List<object> GetLines()
 		{
 			List<object> lines = new List<object>();
@@ -881,28 +923,41 @@ namespace Infragistics.Win.UltraWinGrid
 			return lines;
 		}
 
-		private static void AddLines(RowsCollection rows, List<object> lines)
+		private void AddLines(RowsCollection rows, List<object> lines)
 		{
-			if (rows.Count == 0 || rows.Band.HiddenResolved)
+			// The template add row shows above or below the rows where the settings ask for one; the filter row under the captions.
+			AllowAddNew addNew = this.GetAllowAddNew(rows.Band);
+			bool addRow = rows.List != null && addNew != AllowAddNew.No && addNew != AllowAddNew.Yes;
+			bool addRowOnTop = addNew == AllowAddNew.FixedAddRowOnTop || addNew == AllowAddNew.TemplateOnTop || addNew == AllowAddNew.TemplateOnTopWithTabRepeat;
+			if ((rows.Count == 0 && !addRow) || rows.Band.HiddenResolved)
 				return;
 			if (rows.Band.ColHeadersVisible)
 				lines.Add(rows);
+			if (this.ShowsFilterRow(rows.Band))
+				lines.Add(rows.FilterRow);
+			if (addRow && addRowOnTop)
+				lines.Add(rows.TemplateAddRow);
+			// A summary line (a List<SummaryValue>) lists the summaries shown on it.
+			lines.AddRange(rows.SummaryValues.GetLines(true));
 			foreach (UltraGridRow row in rows)
 			{
-				if (row.Hidden)
+				if (row.HiddenResolved)
 					continue;
 				lines.Add(row);
 				if (row.Expanded)
 					foreach (RowsCollection childRows in row.ChildRowsCollections)
 						AddLines(childRows, lines);
 			}
+			if (addRow && !addRowOnTop)
+				lines.Add(rows.TemplateAddRow);
+			lines.AddRange(rows.SummaryValues.GetLines(false));
 		}
 
 		/// <summary>The bounds of the band's shown columns (ordered by visible position) on the line at y: a button column is two lines wide, the others share the rest.</summary>
 		private List<KeyValuePair<UltraGridColumn, Rectangle>> GetCellBounds(UltraGridBand band, int y)
 		{
 			List<UltraGridColumn> columns = band.Columns.Where(c => !c.Hidden).OrderBy(c => c.Header.VisiblePosition).ToList();
-			int indent = band.Depth * BandIndent;
+			int indent = this.RowIndent(band);
 			int buttonWidth = 2 * this.LineHeight;
 			int buttonColumns = columns.Count(c => c.Style == ColumnStyle.Button);
 			int textColumns = columns.Count - buttonColumns;
@@ -946,7 +1001,8 @@ namespace Infragistics.Win.UltraWinGrid
 			int index = this.GetLines().IndexOf(row);
 			if (index < 0)
 				return null;
-			return new Rectangle(row.Band.Depth * BandIndent, index * this.LineHeight - this.scrollOffset, this.ClientSize.Width - row.Band.Depth * BandIndent, this.LineHeight);
+			int indent = this.RowIndent(row.Band);
+			return new Rectangle(indent, index * this.LineHeight - this.scrollOffset, this.ClientSize.Width - indent, this.LineHeight);
 		}
 
 		/// <summary>The bounds of the shown cell, or null when its row is not shown.</summary>
@@ -1014,10 +1070,41 @@ namespace Infragistics.Win.UltraWinGrid
 				int y = i * this.LineHeight - this.scrollOffset;
 				if (y + this.LineHeight < 0 || y > this.ClientSize.Height)
 					continue;
+				List<SummaryValue> summaryLine = lines[i] as List<SummaryValue>;
+				if (summaryLine != null)
+				{
+					SummaryValuesCollection.DrawLine(e.Graphics, summaryLine, this.GetCellBounds(summaryLine[0].ParentRows.Band, y), this.Font, flags);
+					continue;
+				}
 				RowsCollection captionRows = lines[i] as RowsCollection;
 				UltraGridRow row = lines[i] as UltraGridRow;
 				UltraGridBand band = captionRows != null ? captionRows.Band : row.Band;
-				bool rowActive = row != null && row == this.ActiveRow && this.GetSelectTypeCell(band) == SelectType.None;
+				// The active row (where active appearances are on) and the selected rows are highlighted in the active row appearance's
+				// colours, else the system's; the filter row and the add row have a tinted background, rows a filter leaves out grey text.
+				bool rowActive = row != null && row.ListObject != null && ((row == this.ActiveRow && this.displayLayout.Override.ActiveAppearancesEnabled != DefaultableBoolean.False) || this.selected.Rows.Contains(row));
+				Appearance activeAppearance = this.displayLayout.Override.ActiveRowAppearance;
+				Color highlightBack = activeAppearance != null && !activeAppearance.BackColor.IsEmpty ? activeAppearance.BackColor : SystemColors.Highlight;
+				Color highlightFore = activeAppearance != null && !activeAppearance.ForeColor.IsEmpty ? activeAppearance.ForeColor : SystemColors.HighlightText;
+				bool filterRow = row != null && IsFilterRow(row);
+				Color filterBack = this.displayLayout.Override.FilterRowAppearance.BackColor;
+				if (row != null && row.ListObject == null)
+					using (Brush tint = new SolidBrush(filterRow ? (filterBack.IsEmpty ? SystemColors.Info : filterBack) : SystemColors.ControlLight))
+						e.Graphics.FillRectangle(tint, this.RowIndent(band), y, this.ClientSize.Width, this.LineHeight);
+				// An empty filter row shows the layout's prompt.
+				if (filterRow && !string.IsNullOrEmpty(this.displayLayout.Override.FilterRowPrompt) && band.Columns.Cast<UltraGridColumn>().All(c => band.ColumnFilters[c].FilterConditions.Count == 0) && this.editControl == null)
+				{
+					TextRenderer.DrawText(e.Graphics, this.displayLayout.Override.FilterRowPrompt, this.Font, new Rectangle(this.RowIndent(band) + 3, y, this.ClientSize.Width, this.LineHeight), SystemColors.GrayText, flags);
+					continue;
+				}
+				if (row != null && this.ShowsExpansionIndicator(row))
+				{
+					Rectangle box = this.ExpansionIndicatorRect(row, y);
+					e.Graphics.FillRectangle(SystemBrushes.Window, box);
+					e.Graphics.DrawRectangle(SystemPens.ControlDark, box);
+					e.Graphics.DrawLine(SystemPens.ControlText, box.Left + 2, box.Top + 4, box.Right - 2, box.Top + 4);
+					if (!row.Expanded)
+						e.Graphics.DrawLine(SystemPens.ControlText, box.Left + 4, box.Top + 2, box.Left + 4, box.Bottom - 2);
+				}
 				foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(band, y))
 				{
 					Rectangle cellBounds = bounds.Value;
@@ -1027,6 +1114,21 @@ namespace Infragistics.Win.UltraWinGrid
 						bool headerSelected = this.selected.Columns.Contains(bounds.Key.Header);
 						e.Graphics.FillRectangle(headerSelected ? SystemBrushes.Highlight : SystemBrushes.Control, cellBounds);
 						e.Graphics.DrawRectangle(SystemPens.ControlDark, cellBounds.X, cellBounds.Y, cellBounds.Width - 1, cellBounds.Height - 1);
+						// A header shows its filter button (filter drop-down) and its sort indicator at its right end, left of the summary button.
+						Rectangle? filterButton = this.FilterButtonRect(bounds.Key, cellBounds);
+						int right = filterButton.HasValue ? filterButton.Value.Left - 2 : cellBounds.Right - (this.AllowsRowSummaries(band) ? this.LineHeight : 2);
+						if (filterButton.HasValue)
+							ControlPaint.DrawComboButton(e.Graphics, filterButton.Value, band.ColumnFilters[bounds.Key].FilterConditions.Count > 0 ? ButtonState.Pushed : ButtonState.Normal);
+						if (bounds.Key.SortIndicator == SortIndicator.Ascending || bounds.Key.SortIndicator == SortIndicator.Descending)
+						{
+							int middle = cellBounds.Y + cellBounds.Height / 2;
+							Point[] triangle = bounds.Key.SortIndicator == SortIndicator.Ascending
+								? new[] { new Point(right - 10, middle + 3), new Point(right - 2, middle + 3), new Point(right - 6, middle - 3) }
+								: new[] { new Point(right - 10, middle - 3), new Point(right - 2, middle - 3), new Point(right - 6, middle + 3) };
+							e.Graphics.FillPolygon(SystemBrushes.ControlDarkDark, triangle);
+							right -= 12;
+						}
+						textBounds.Width = Math.Max(0, right - textBounds.X);
 						TextRenderer.DrawText(e.Graphics, bounds.Key.Header.Caption, this.Font, textBounds, headerSelected ? SystemColors.HighlightText : SystemColors.ControlText, flags);
 						if (this.AllowsRowSummaries(band))
 							TextRenderer.DrawText(e.Graphics, "\u03A3", this.Font, new Rectangle(cellBounds.Right - this.LineHeight, cellBounds.Y, this.LineHeight, cellBounds.Height), SystemColors.ControlText, flags | TextFormatFlags.HorizontalCenter);
@@ -1037,7 +1139,17 @@ namespace Infragistics.Win.UltraWinGrid
 						continue;
 					bool highlighted = rowActive || this.selected.Cells.Contains(cell);
 					if (highlighted)
-						e.Graphics.FillRectangle(SystemBrushes.Highlight, cellBounds);
+						using (Brush back = new SolidBrush(rowActive ? highlightBack : SystemColors.Highlight))
+							e.Graphics.FillRectangle(back, cellBounds);
+					if (cell == this.activeCell)
+						ControlPaint.DrawFocusRectangle(e.Graphics, Rectangle.Inflate(cellBounds, -1, -1));
+					if (!filterRow && bounds.Key.Style != ColumnStyle.Button && cell.EditorResolved is CheckEditor)
+					{
+						// A check box column's cells show a check box.
+						object check = cell.Value;
+						ControlPaint.DrawCheckBox(e.Graphics, cellBounds.X + 3, cellBounds.Y + (cellBounds.Height - 13) / 2, 13, 13, ButtonState.Flat | (check is bool && (bool)check ? ButtonState.Checked : ButtonState.Normal));
+						continue;
+					}
 					if (bounds.Key.Style == ColumnStyle.Button)
 					{
 						Rectangle button = Rectangle.Inflate(cellBounds, -2, -2);
@@ -1052,6 +1164,13 @@ namespace Infragistics.Win.UltraWinGrid
 							TextRenderer.DrawText(e.Graphics, cell.Text, this.Font, button, SystemColors.ControlText, flags | TextFormatFlags.HorizontalCenter);
 						continue;
 					}
+					// A control container editor's cells are drawn by its rendering control.
+					Infragistics.Win.UltraWinEditors.UltraControlContainerEditor container = bounds.Key.EditorComponent as Infragistics.Win.UltraWinEditors.UltraControlContainerEditor;
+					if (container != null && container.RenderingControl != null && !filterRow)
+					{
+						container.DrawCell(e.Graphics, cellBounds, cell.Value, cell.Text);
+						continue;
+					}
 					ProgressBar progressEditor = bounds.Key.EditorComponent as ProgressBar;
 					if (progressEditor != null && cell.Value is IConvertible && !(cell.Value is string) && progressEditor.Maximum > progressEditor.Minimum)
 					{
@@ -1063,10 +1182,15 @@ namespace Infragistics.Win.UltraWinGrid
 						TextRenderer.DrawText(e.Graphics, ((int)Math.Round(fraction * 100)) + "%", this.Font, bar, SystemColors.ControlText, flags | TextFormatFlags.HorizontalCenter);
 						continue;
 					}
-					TextRenderer.DrawText(e.Graphics, cell.Text, this.Font, textBounds, highlighted ? SystemColors.HighlightText : this.ForeColor, flags);
+					// The text in the fore colour of the cell's, else the column's cell appearance (grey on the add row and rows a filter leaves out).
+					Color fore = cell.HasAppearance && !cell.Appearance.ForeColor.IsEmpty ? cell.Appearance.ForeColor
+						: bounds.Key.HasCellAppearance && !bounds.Key.CellAppearance.ForeColor.IsEmpty ? bounds.Key.CellAppearance.ForeColor : this.ForeColor;
+					if ((row.ListObject == null && !filterRow) || row.IsFilteredOut)
+						fore = SystemColors.GrayText;
+					TextRenderer.DrawText(e.Graphics, filterRow ? this.GetFilterOperandText(bounds.Key) : cell.Text, this.Font, textBounds, highlighted ? (rowActive ? highlightFore : SystemColors.HighlightText) : fore, flags);
 				}
 				if (row != null)
-					e.Graphics.DrawLine(SystemPens.ControlLight, band.Depth * BandIndent, y + this.LineHeight - 1, this.ClientSize.Width, y + this.LineHeight - 1);
+					e.Graphics.DrawLine(SystemPens.ControlLight, this.RowIndent(band), y + this.LineHeight - 1, this.ClientSize.Width, y + this.LineHeight - 1);
 			}
 			this.DrawDataAreaFilter(e.Graphics);
 		}
@@ -1086,13 +1210,25 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>A left press on a cell makes its row and the cell active, selects the cell where its band selects single cells, or its row where the layout's click selects single rows (raising BeforeSelectChange, whose cancel keeps the selection, then AfterSelectChange) and raises ClickCellButton for a button column; a left press on a column header goes to OnHeaderMouseDown.</summary>
 		protected override void OnMouseDown(MouseEventArgs e)
 		{
+			this.mouseActivating = true;
 			this.Focus();
+			this.mouseActivating = false;
 			// A left press on a button element (e.g. a check box a creation filter put in a header) is its click.
 			ButtonUIElementBase button = e.Button == MouseButtons.Left ? this.displayLayout.UIElement.ElementFromPoint(e.Location) as ButtonUIElementBase : null;
 			if (button != null)
 			{
 				button.OnClick();
 				this.Invalidate();
+				return;
+			}
+			// A left press on a row's expansion indicator expands or collapses the row.
+			int lineY;
+			UltraGridRow lineRow = e.Button == MouseButtons.Left ? this.GetLineAt(e.Location, out lineY) as UltraGridRow : null;
+			if (lineRow != null && e.X < this.RowIndent(lineRow.Band) && e.X >= this.RowIndent(lineRow.Band) - BandIndent && this.ShowsExpansionIndicator(lineRow))
+			{
+				this.EndCellEdit(true);
+				lineRow.Expanded = !lineRow.Expanded;
+				base.OnMouseDown(e);
 				return;
 			}
 			UltraGridCell cell = e.Button == MouseButtons.Left ? this.GetCellFromPoint(e.Location) : null;
@@ -1108,16 +1244,27 @@ namespace Infragistics.Win.UltraWinGrid
 					this.selected.Columns.Reset();
 					this.selected.Cells.Add(cell);
 				}
-				if (this.displayLayout.Override.CellClickAction == CellClickAction.RowSelect && this.displayLayout.Override.SelectTypeRow == SelectType.Single
-					&& !(this.selected.Rows.Count == 1 && this.selected.Rows[0] == cell.Row) && !this.OnBeforeSelectChange(new BeforeSelectChangeEventArgs(typeof(UltraGridRow))))
-				{
-					this.selected.Rows.Reset();
-					this.selected.Rows.Add(cell.Row);
-				}
+				this.SelectRowOnClick(cell.Row);
 				if (cell.Column.Style == ColumnStyle.Button && this.ClickCellButton != null)
 					this.ClickCellButton(this, new CellEventArgs(cell));
 				if (this.ClickCell != null)
 					this.ClickCell(this, new ClickCellEventArgs(cell));
+				// A control container editor hosts its editing control over the clicked cell.
+				Infragistics.Win.UltraWinEditors.UltraControlContainerEditor hosting = cell.Column.EditorComponent as Infragistics.Win.UltraWinEditors.UltraControlContainerEditor;
+				Rectangle? hostBounds = this.GetCellRect(cell);
+				if (hosting != null && hosting.EditingControl != null && !IsFilterRow(cell.Row) && hostBounds.HasValue)
+				{
+					this.EndCellEdit(true);
+					hosting.EditCell(this, hostBounds.Value, cell);
+					this.Invalidate();
+					base.OnMouseDown(e);
+					return;
+				}
+				// Where a click edits (the default), the cell goes into edit mode; a filter row cell always does.
+				CellClickAction clickAction = this.GetCellClickAction(cell.Column);
+				if ((IsFilterRow(cell.Row) || clickAction == CellClickAction.Default || clickAction == CellClickAction.Edit || clickAction == CellClickAction.EditAndSelectText)
+					&& this.BeginCellEdit(cell, null) && this.editControl is ComboBox)
+					((ComboBox)this.editControl).DroppedDown = true;
 				this.Invalidate();
 			}
 			else if (e.Button == MouseButtons.Left)
@@ -1127,6 +1274,7 @@ namespace Infragistics.Win.UltraWinGrid
 
 		protected override void OnMouseWheel(MouseEventArgs e)
 		{
+			this.EndCellEdit(true);
 			base.OnMouseWheel(e);
 			this.scrollOffset -= Math.Sign(e.Delta) * 3 * this.LineHeight;
 			this.GetLines();
@@ -1165,6 +1313,636 @@ namespace Infragistics.Win.UltraWinGrid
 		public void ResetDisplayLayout()
 		{
 			this.displayLayout.Override.Reset();
+		}
+		// Editing, expansion, sorting and filtering by mouse and keyboard. A cell in edit mode has a plain
+		// text box (a drop-down list for a column whose value list has items) over it; Enter, Tab, the
+		// up and down keys or leaving it write the value back, Escape drops it. A check box column's
+		// cell toggles on a click.
+		private Control editControl;
+		private UltraGridCell editCell;
+		private bool endingEdit;
+		private bool mouseActivating;
+
+		/// <summary>Counts additions, removals and resets of the bound lists, so sorted rows sort again.</summary>
+		internal int ListVersion { get; private set; }
+
+		/// <summary>The text in the edit control while a cell is in edit mode (null otherwise).</summary>
+		internal string EditText
+		{
+			get { return this.editControl == null ? null : this.editControl.Text; }
+		}
+
+		private UltraGridOverride BandOverride(UltraGridBand band)
+		{
+			return band == null ? this.displayLayout.Override : band.Override;
+		}
+
+		private HeaderClickAction GetHeaderClickAction(UltraGridBand band)
+		{
+			HeaderClickAction action = this.BandOverride(band).HeaderClickAction;
+			return action != HeaderClickAction.Default ? action : this.displayLayout.Override.HeaderClickAction;
+		}
+
+		/// <summary>Whether header clicks only set the sort indicators and the code sorts the data (external sorting).</summary>
+		internal bool SortsExternally(UltraGridBand band)
+		{
+			HeaderClickAction action = this.GetHeaderClickAction(band);
+			return action == HeaderClickAction.ExternalSortSingle || action == HeaderClickAction.ExternalSortMulti;
+		}
+
+		/// <summary>Whether rows a filter leaves out are hidden (else they are shown greyed).</summary>
+		internal bool HidesFilteredOutRows(UltraGridBand band)
+		{
+			RowFilterAction action = this.BandOverride(band).RowFilterAction != RowFilterAction.Default ? this.BandOverride(band).RowFilterAction : this.displayLayout.Override.RowFilterAction;
+			return action != RowFilterAction.AppearancesOnly && action != RowFilterAction.DisableFilteredOutRows && action != RowFilterAction.FilterCells;
+		}
+
+		/// <summary>Whether the column filters: as set on the column, else the band, else the layout; where none sets it, a filter row asked for turns filtering on.</summary>
+		private bool AllowsFiltering(UltraGridColumn column)
+		{
+			if (column.AllowRowFiltering != DefaultableBoolean.Default)
+				return column.AllowRowFiltering == DefaultableBoolean.True;
+			DefaultableBoolean allow = this.BandOverride(column.Band).AllowRowFiltering;
+			allow = allow != DefaultableBoolean.Default ? allow : this.displayLayout.Override.AllowRowFiltering;
+			return allow == DefaultableBoolean.True || (allow == DefaultableBoolean.Default && this.UsesFilterRow(column.Band));
+		}
+
+		private bool UsesFilterRow(UltraGridBand band)
+		{
+			FilterUIType type = this.BandOverride(band).FilterUIType != FilterUIType.Default ? this.BandOverride(band).FilterUIType : this.displayLayout.Override.FilterUIType;
+			return type == FilterUIType.FilterRow;
+		}
+
+		/// <summary>The filter button of a column header where the column filters by drop-down (not by filter row); null otherwise.</summary>
+		private Rectangle? FilterButtonRect(UltraGridColumn column, Rectangle header)
+		{
+			if (!this.AllowsFiltering(column) || this.UsesFilterRow(column.Band))
+				return null;
+			int right = header.Right - (this.AllowsRowSummaries(column.Band) ? this.LineHeight : 0);
+			return new Rectangle(right - this.LineHeight + 3, header.Y + 3, this.LineHeight - 6, header.Height - 6);
+		}
+
+		private bool ShowsFilterRow(UltraGridBand band)
+		{
+			return this.UsesFilterRow(band) && band.Columns.Any(c => !c.Hidden && this.AllowsFiltering(c));
+		}
+
+		private AllowAddNew GetAllowAddNew(UltraGridBand band)
+		{
+			return this.BandOverride(band).AllowAddNew != AllowAddNew.No ? this.BandOverride(band).AllowAddNew : this.displayLayout.Override.AllowAddNew;
+		}
+
+		private CellClickAction GetCellClickAction(UltraGridColumn column)
+		{
+			if (column.CellClickAction != CellClickAction.Default)
+				return column.CellClickAction;
+			CellClickAction action = this.BandOverride(column.Band).CellClickAction;
+			return action != CellClickAction.Default ? action : this.displayLayout.Override.CellClickAction;
+		}
+
+		private static bool IsFilterRow(UltraGridRow row)
+		{
+			return row.ListObject == null && row.ParentCollection != null && row == row.ParentCollection.FilterRow;
+		}
+
+		private static bool IsTemplateRow(UltraGridRow row)
+		{
+			return row.ListObject == null && row.ParentCollection != null && !IsFilterRow(row);
+		}
+
+		/// <summary>Rows of a band with child bands show an expansion indicator (unless the settings say never; only rows with child rows by default).</summary>
+		private bool ShowsExpansionIndicator(UltraGridRow row)
+		{
+			if (row.ListObject == null || !this.displayLayout.Bands.Cast<UltraGridBand>().Any(b => b.ParentBand == row.Band && !b.HiddenResolved))
+				return false;
+			ShowExpansionIndicator show = this.BandOverride(row.Band).ExpansionIndicator != ShowExpansionIndicator.Default ? this.BandOverride(row.Band).ExpansionIndicator : this.displayLayout.Override.ExpansionIndicator;
+			return show == ShowExpansionIndicator.Always || (show != ShowExpansionIndicator.Never && row.HasChild());
+		}
+
+		/// <summary>Where a band's cells start: indented by band depth, and by one more step for the expansion indicators when the grid shows child bands.</summary>
+		private int RowIndent(UltraGridBand band)
+		{
+			bool hasChildBands = this.displayLayout.Bands.Cast<UltraGridBand>().Any(b => b.ParentBand != null && !b.HiddenResolved);
+			return (band.Depth + (hasChildBands ? 1 : 0)) * BandIndent;
+		}
+
+		private Rectangle ExpansionIndicatorRect(UltraGridRow row, int y)
+		{
+			return new Rectangle(this.RowIndent(row.Band) - BandIndent + 3, y + (this.LineHeight - 9) / 2, 9, 9);
+		}
+
+		/// <summary>The line at the point (a RowsCollection for a caption line, an UltraGridRow for a row), or null.</summary>
+		private object GetLineAt(Point point, out int y)
+		{
+			List<object> lines = this.GetLines();
+			int index = point.Y + this.scrollOffset < 0 ? -1 : (point.Y + this.scrollOffset) / this.LineHeight;
+			y = index * this.LineHeight - this.scrollOffset;
+			return index >= 0 && index < lines.Count ? lines[index] : null;
+		}
+
+		/// <summary>Puts the cell in edit mode (after BeforeEnterEditMode, which can cancel): a check box cell toggles at once; other cells get an edit control holding the typed text or the value. False when the cell can't be edited.</summary>
+		internal bool BeginCellEdit(UltraGridCell cell, string typed)
+		{
+			if (cell == null || cell.IsInEditMode || cell.Column.Style == ColumnStyle.Button)
+				return false;
+			bool filterCell = IsFilterRow(cell.Row);
+			if (filterCell ? !this.AllowsFiltering(cell.Column) : !cell.CanEnterEditMode)
+				return false;
+			this.EndCellEdit(true);
+			if (this.activeCell != cell)
+				this.ActiveCell = cell;
+			if (this.activeCell != cell)
+				return false;
+			CancelEventArgs enter = new CancelEventArgs();
+			if (this.BeforeEnterEditMode != null)
+				this.BeforeEnterEditMode(this, enter);
+			Rectangle? bounds = this.GetCellRect(cell);
+			if (enter.Cancel || bounds == null)
+				return false;
+			if (!filterCell && cell.EditorResolved is CheckEditor)
+			{
+				object value = cell.Value;
+				bool check = !(value is bool && (bool)value);
+				this.SetEditorValue(cell, check);
+				this.RaiseCellChange(cell);
+				this.CommitCellValue(cell, check);
+				return true;
+			}
+			IList items = filterCell ? null : GetListItems(cell.Column);
+			Control control;
+			if (items != null)
+			{
+				ComboBox combo = new ComboBox { DropDownStyle = ComboBoxStyle.DropDownList };
+				foreach (ValueListItem item in items)
+					combo.Items.Add(item);
+				combo.DisplayMember = "DisplayText";
+				foreach (ValueListItem item in items)
+					if (object.Equals(item.DataValue, cell.Value) || (item.DataValue != null && cell.Value != null && item.DataValue.ToString() == cell.Value.ToString()) || item.DisplayText == cell.Text)
+						combo.SelectedItem = item;
+				combo.SelectionChangeCommitted += (s, e) =>
+				{
+					ValueListItem item = (ValueListItem)combo.SelectedItem;
+					this.SetEditorValue(cell, item == null ? null : item.DataValue);
+					this.RaiseCellChange(cell);
+				};
+				control = combo;
+			}
+			else
+			{
+				object value = cell.Value;
+				string text = filterCell ? this.GetFilterOperandText(cell.Column) : value == null || value is DBNull ? string.Empty : value.ToString();
+				TextBox box = new TextBox { BorderStyle = BorderStyle.FixedSingle, Text = typed ?? text };
+				box.TextChanged += (s, e) =>
+				{
+					this.SetEditorValue(cell, box.Text);
+					this.RaiseCellChange(cell);
+				};
+				box.PreviewKeyDown += (s, e) => { if (e.KeyCode == Keys.Tab) e.IsInputKey = true; };
+				control = box;
+			}
+			control.Bounds = bounds.Value;
+			control.Font = this.Font;
+			control.KeyDown += this.OnEditControlKeyDown;
+			control.Leave += (s, e) => this.EndCellEdit(true);
+			this.editCell = cell;
+			this.editControl = control;
+			cell.EnterEditMode(true);
+			this.Controls.Add(control);
+			control.Focus();
+			TextBox textBox = control as TextBox;
+			if (textBox != null)
+			{
+				if (typed != null)
+					textBox.Select(textBox.Text.Length, 0);
+				else
+					textBox.SelectAll();
+			}
+			if (this.AfterEnterEditMode != null)
+				this.AfterEnterEditMode(this, EventArgs.Empty);
+			return true;
+		}
+
+		/// <summary>The items a column's value list or editor control offers (null when it has none to list).</summary>
+		private static IList GetListItems(UltraGridColumn column)
+		{
+			ValueList valueList = column.ValueList as ValueList;
+			if (valueList != null && valueList.ValueListItems.Count > 0)
+				return valueList.ValueListItems;
+			BindableValueList bindable = column.ValueList as BindableValueList;
+			if (bindable != null && bindable.ValueListItems.Count > 0)
+				return bindable.ValueListItems;
+			return column.EditorComponentItems;
+		}
+
+		/// <summary>The column's editor (one no control hosts) holds the value being edited, as CellChange handlers read it.</summary>
+		private void SetEditorValue(UltraGridCell cell, object value)
+		{
+			EmbeddableEditorBase editor = cell.Column.Editor;
+			if (editor != null && editor.HostControl == null)
+				editor.Value = value;
+		}
+
+		private void RaiseCellChange(UltraGridCell cell)
+		{
+			if (this.CellChange != null && !IsFilterRow(cell.Row))
+				this.CellChange(this, new CellEventArgs(cell));
+		}
+
+		private void OnEditControlKeyDown(object sender, KeyEventArgs e)
+		{
+			ComboBox combo = sender as ComboBox;
+			if ((e.KeyCode == Keys.Up || e.KeyCode == Keys.Down) && combo != null && combo.DroppedDown)
+				return;
+			if (e.KeyCode == Keys.Escape)
+				this.EndCellEdit(false);
+			else if (e.KeyCode == Keys.Enter)
+				this.EndCellEdit(true);
+			else if (e.KeyCode == Keys.Tab || ((e.KeyCode == Keys.Up || e.KeyCode == Keys.Down) && combo == null))
+			{
+				this.EndCellEdit(true);
+				if (e.KeyCode == Keys.Tab)
+				{
+					this.PerformAction(e.Shift ? UltraGridAction.PrevCellByTab : UltraGridAction.NextCellByTab);
+					this.BeginCellEdit(this.activeCell, null);
+				}
+				else
+					this.MoveActiveRow(e.KeyCode == Keys.Down ? 1 : -1);
+			}
+			else
+				return;
+			e.Handled = true;
+			e.SuppressKeyPress = true;
+		}
+
+		/// <summary>Ends edit mode: with commit the edited value goes to the cell (its text converted to the column's type; a text the type refuses raises Error and keeps the value), then AfterExitEditMode.</summary>
+		internal void EndCellEdit(bool commit)
+		{
+			if (this.editControl == null || this.endingEdit)
+				return;
+			this.endingEdit = true;
+			try
+			{
+				UltraGridCell cell = this.editCell;
+				Control control = this.editControl;
+				bool hadFocus = control.ContainsFocus;
+				ComboBox combo = control as ComboBox;
+				object newValue = null;
+				bool converted = true;
+				if (commit && combo != null)
+				{
+					converted = combo.SelectedItem != null;
+					newValue = converted ? ((ValueListItem)combo.SelectedItem).DataValue : null;
+				}
+				else if (commit && IsFilterRow(cell.Row))
+					newValue = control.Text;
+				else if (commit)
+					converted = this.TryConvert(cell.Column, control.Text, out newValue);
+				this.editControl = null;
+				this.editCell = null;
+				cell.ExitEditMode();
+				this.Controls.Remove(control);
+				control.Dispose();
+				if (hadFocus)
+					this.Focus();
+				if (commit && converted)
+					this.CommitCellValue(cell, newValue);
+				else if (commit)
+					this.OnError(new ErrorEventArgs(new FormatException("'" + control.Text + "' is not a valid " + cell.Column.DataType.Name + " for " + cell.Column.Key + ".")));
+				if (this.AfterExitEditMode != null)
+					this.AfterExitEditMode(this, EventArgs.Empty);
+				this.Invalidate();
+			}
+			finally
+			{
+				this.endingEdit = false;
+			}
+		}
+
+		/// <summary>The typed text as the column's type: empty gives no value; a value list column takes the item showing the text.</summary>
+		private bool TryConvert(UltraGridColumn column, string text, out object value)
+		{
+			value = null;
+			Type type = System.Nullable.GetUnderlyingType(column.DataType) ?? column.DataType;
+			if (column.ValueList != null)
+			{
+				int index = -1;
+				object listValue = column.ValueList.GetValue(text, ref index);
+				if (index >= 0)
+				{
+					value = listValue;
+					return true;
+				}
+			}
+			if (text.Length == 0)
+			{
+				value = type == typeof(string) ? (object)string.Empty : DBNull.Value;
+				return true;
+			}
+			try
+			{
+				value = type == typeof(object) || type == typeof(string) ? text : type.IsEnum ? Enum.Parse(type, text, true) : Convert.ChangeType(text, type, System.Globalization.CultureInfo.CurrentCulture);
+				return true;
+			}
+			catch (Exception exception)
+			{
+				if (exception is FormatException || exception is InvalidCastException || exception is OverflowException || exception is ArgumentException)
+					return false;
+				throw;
+			}
+		}
+
+		/// <summary>Writes an edited value: a filter cell sets its column's filter; otherwise BeforeCellUpdate (which can cancel), a value typed in the add row first adds a row, the cell takes the value (raising AfterCellUpdate) and InitializeRow is raised again; the row is updated when another row becomes active or the grid loses focus.</summary>
+		private void CommitCellValue(UltraGridCell cell, object newValue)
+		{
+			UltraGridRow row = cell.Row;
+			if (IsFilterRow(row))
+			{
+				string text = newValue as string;
+				this.ApplyColumnFilter(cell.Column, this.GetFilterRowOperator(cell.Column), string.IsNullOrEmpty(text) ? null : text);
+				return;
+			}
+			object oldValue = cell.Value;
+			if (object.Equals(oldValue, newValue) || ((oldValue == null || oldValue is DBNull) && (newValue == null || newValue is DBNull)))
+				return;
+			BeforeCellUpdateEventArgs before = new BeforeCellUpdateEventArgs();
+			if (this.BeforeCellUpdate != null)
+				this.BeforeCellUpdate(this, before);
+			if (before.Cancel)
+				return;
+			if (IsTemplateRow(row))
+			{
+				row = this.AddRowFromTemplate(row);
+				if (row == null)
+					return;
+				cell = row.Cells[cell.Column];
+				this.ActiveCell = cell;
+			}
+			try
+			{
+				cell.Value = newValue;
+			}
+			catch (Exception exception)
+			{
+				if (exception is ArgumentException || exception is FormatException || exception is InvalidCastException || exception is System.Data.DataException)
+					return;
+				throw;
+			}
+			row.HasPendingUpdate = true;
+			// The row is initialized again with its new value (InitializeRow, unless the event manager has it off).
+			if (this.EventManager.IsEnabled(GridEventIds.InitializeRow))
+				this.ReinitializeRow(row);
+			this.Invalidate();
+		}
+
+		/// <summary>Adds a row to the template row's list with the values its cells hold, raises InitializeRow for it, makes it active and starts the template row afresh.</summary>
+		private UltraGridRow AddRowFromTemplate(UltraGridRow templateRow)
+		{
+			RowsCollection rows = templateRow.ParentCollection;
+			UltraGridRow row = rows.AddNewRow();
+			if (row == null)
+				return null;
+			foreach (UltraGridColumn column in row.Band.Columns)
+			{
+				object value = templateRow.Cells[column].Value;
+				if (value != null && column.Property != null && !column.Property.IsReadOnly)
+				{
+					try
+					{
+						column.Property.SetValue(row.ListObject, value);
+					}
+					catch (Exception exception)
+					{
+						if (!(exception is ArgumentException || exception is FormatException || exception is InvalidCastException || exception is System.Data.DataException))
+							throw;
+					}
+				}
+			}
+			IEditableObject editable = row.ListObject as IEditableObject;
+			if (editable != null)
+				editable.EndEdit();
+			ICancelAddNew addNew = rows.List as ICancelAddNew;
+			if (addNew != null)
+				addNew.EndNew(rows.List.IndexOf(row.ListObject));
+			this.ListVersion++;
+			if (this.InitializeRow != null)
+				this.InitializeRow(this, new InitializeRowEventArgs(row, false));
+			rows.ResetTemplateAddRow();
+			this.InitializeTemplateRow(rows);
+			this.ActiveRow = row;
+			return row;
+		}
+
+		/// <summary>The operator a filter row cell applies: the column's, the band's or the layout's default; where none is set, starts-with for text and equals for other types.</summary>
+		private FilterComparisionOperator GetFilterRowOperator(UltraGridColumn column)
+		{
+			FilterOperatorDefaultValue value = column.FilterOperatorDefaultValue;
+			if (value == FilterOperatorDefaultValue.Equals || value == FilterOperatorDefaultValue.Default)
+				value = this.BandOverride(column.Band).FilterOperatorDefaultValue;
+			if (value == FilterOperatorDefaultValue.Equals || value == FilterOperatorDefaultValue.Default)
+				value = this.displayLayout.Override.FilterOperatorDefaultValue;
+			if (value == FilterOperatorDefaultValue.Contains)
+				return FilterComparisionOperator.Contains;
+			if (value == FilterOperatorDefaultValue.StartsWith || column.DataType == typeof(string))
+				return FilterComparisionOperator.StartsWith;
+			return FilterComparisionOperator.Equals;
+		}
+
+		private string GetFilterOperandText(UltraGridColumn column)
+		{
+			ColumnFilter filter = column.Band.ColumnFilters[column];
+			object operand = filter.FilterConditions.Count == 0 ? null : filter.FilterConditions[0].CompareValue;
+			return operand == null ? string.Empty : operand.ToString();
+		}
+
+		/// <summary>Sets the column's filter to one condition (none for a null operand) after BeforeRowFilterChanged, which can cancel, then raises AfterRowFilterChanged; rows the filters leave out are hidden or greyed.</summary>
+		internal void ApplyColumnFilter(UltraGridColumn column, FilterComparisionOperator op, object operand)
+		{
+			BeforeRowFilterChangedEventArgs before = new BeforeRowFilterChangedEventArgs();
+			if (this.BeforeRowFilterChanged != null)
+				this.BeforeRowFilterChanged(this, before);
+			if (before.Cancel)
+				return;
+			ColumnFilter filter = column.Band.ColumnFilters[column];
+			filter.FilterConditions.Clear();
+			if (operand != null)
+				filter.FilterConditions.Add(new FilterCondition(column, op, operand));
+			if (this.ActiveRow != null && this.ActiveRow.HiddenResolved)
+				this.ActiveRow = null;
+			if (this.AfterRowFilterChanged != null)
+				this.AfterRowFilterChanged(this, new AfterRowFilterChangedEventArgs { Column = column, NewColumnFilter = filter, Rows = this.rows });
+			this.Invalidate();
+		}
+
+		/// <summary>A header's filter button drops down "(All)" and the column's distinct values in the band's rows; picking one filters on it.</summary>
+		private void ShowFilterDropDown(UltraGridColumn column, Rectangle header)
+		{
+			ContextMenuStrip menu = this.filterDropDown = new ContextMenuStrip();
+			menu.Items.Add("(All)", null, (s, e) => this.ApplyColumnFilter(column, FilterComparisionOperator.Equals, null));
+			SortedDictionary<string, object> values = new SortedDictionary<string, object>(StringComparer.CurrentCultureIgnoreCase);
+			foreach (UltraGridRow row in this.RowsOfBand(this.rows, column.Band))
+			{
+				object value = row.Cells[column].Value;
+				string text = row.Cells[column].Text;
+				if (value != null && !(value is DBNull) && !values.ContainsKey(text))
+					values.Add(text, value);
+			}
+			foreach (KeyValuePair<string, object> value in values)
+			{
+				object operand = value.Value;
+				menu.Items.Add(value.Key, null, (s, e) => this.ApplyColumnFilter(column, FilterComparisionOperator.Equals, operand));
+			}
+			menu.Closed += (s, e) => this.BeginInvoke(new MethodInvoker(menu.Dispose));
+			menu.Show(this, new Point(header.Left, header.Bottom));
+		}
+
+		/// <summary>The filter drop-down last shown.</summary>
+		private ContextMenuStrip filterDropDown;
+
+		private IEnumerable<UltraGridRow> RowsOfBand(RowsCollection rows, UltraGridBand band)
+		{
+			foreach (UltraGridRow row in rows)
+			{
+				if (row.Band == band)
+					yield return row;
+				else if (band.Depth > row.Band.Depth)
+					foreach (RowsCollection childRows in row.ChildRowsCollections)
+						foreach (UltraGridRow child in this.RowsOfBand(childRows, band))
+							yield return child;
+			}
+		}
+
+		/// <summary>A header click that sorts (after BeforeSortChange, which can cancel): the column's direction toggles, starting in the initial sort direction (ascending by default); single sorting, or multi sorting without Ctrl, drops the other sorted columns (group-by columns stay); then AfterSortChange.</summary>
+		private void SortByHeader(UltraGridColumn column, bool addToSort)
+		{
+			BeforeSortChangeEventArgs before = new BeforeSortChangeEventArgs();
+			if (this.BeforeSortChange != null)
+				this.BeforeSortChange(this, before);
+			if (before.Cancel)
+				return;
+			this.EndCellEdit(true);
+			SortedColumnsCollection sorted = column.Band.SortedColumns;
+			HeaderClickAction action = this.GetHeaderClickAction(column.Band);
+			bool multi = (action == HeaderClickAction.SortMulti || action == HeaderClickAction.ExternalSortMulti) && addToSort;
+			if (!multi)
+				foreach (UltraGridColumn other in sorted.ToList())
+					if (other != column && !other.IsGroupByColumn)
+						sorted.Remove(other);
+			if (sorted.Contains(column))
+			{
+				column.SortIndicator = column.SortIndicator == SortIndicator.Ascending ? SortIndicator.Descending : SortIndicator.Ascending;
+				sorted.RefreshSort(false);
+			}
+			else
+			{
+				SortDirection initial = this.BandOverride(column.Band).InitialSortDirection != SortDirection.Default ? this.BandOverride(column.Band).InitialSortDirection : this.displayLayout.Override.InitialSortDirection;
+				sorted.Add(column, initial == SortDirection.Descending);
+			}
+			if (this.AfterSortChange != null)
+				this.AfterSortChange(this, new BandEventArgs { Band = column.Band });
+			this.Invalidate();
+		}
+
+		/// <summary>Makes the shown data row that many rows below (or above) the active row active; the active cell follows in its column.</summary>
+		private void MoveActiveRow(int step)
+		{
+			List<UltraGridRow> shown = this.GetLines().OfType<UltraGridRow>().Where(r => r.ListObject != null || IsTemplateRow(r)).ToList();
+			if (shown.Count == 0)
+				return;
+			int index = this.ActiveRow == null ? -1 : shown.IndexOf(this.ActiveRow);
+			int target = index < 0 ? 0 : Math.Max(0, Math.Min(shown.Count - 1, index + step));
+			UltraGridRow row = shown[target];
+			if (this.activeCell != null && this.activeCell.Row != row)
+			{
+				UltraGridColumn column = row.Band == this.activeCell.Row.Band ? this.activeCell.Column : row.Band.Columns.Cast<UltraGridColumn>().FirstOrDefault(c => !c.Hidden);
+				if (column != null)
+					this.ActiveCell = row.Cells[column];
+			}
+			this.ActiveRow = row;
+			this.SelectRowOnClick(row);
+			this.ScrollRowIntoView(row);
+		}
+
+		/// <summary>Where a click selects rows, the row becomes the one selected row (raising BeforeSelectChange, whose cancel keeps the selection, then AfterSelectChange).</summary>
+		private void SelectRowOnClick(UltraGridRow row)
+		{
+			if (this.displayLayout.Override.CellClickAction == CellClickAction.RowSelect && this.displayLayout.Override.SelectTypeRow == SelectType.Single && row.ListObject != null
+				&& !(this.selected.Rows.Count == 1 && this.selected.Rows[0] == row) && !this.OnBeforeSelectChange(new BeforeSelectChangeEventArgs(typeof(UltraGridRow))))
+			{
+				this.selected.Rows.Reset();
+				this.selected.Rows.Add(row);
+			}
+		}
+
+		/// <summary>Scrolls the shown grid so the row's line is in view (not while the grid is laid out yet or hidden).</summary>
+		private void ScrollRowIntoView(UltraGridRow row)
+		{
+			if (!this.IsHandleCreated || !this.Visible || this.ClientSize.Height < 2 * this.LineHeight)
+				return;
+			int index = this.GetLines().IndexOf(row);
+			if (index < 0)
+				return;
+			if (index * this.LineHeight < this.scrollOffset)
+				this.scrollOffset = index * this.LineHeight;
+			else if ((index + 1) * this.LineHeight > this.scrollOffset + this.ClientSize.Height)
+				this.scrollOffset = (index + 1) * this.LineHeight - this.ClientSize.Height;
+			this.Invalidate();
+		}
+
+		protected override bool IsInputKey(Keys keyData)
+		{
+			Keys key = keyData & Keys.KeyCode;
+			return key == Keys.Up || key == Keys.Down || key == Keys.Left || key == Keys.Right || base.IsInputKey(keyData);
+		}
+
+		/// <summary>Keys: F2 edits the active cell; up and down move the active row, left and right the active cell.</summary>
+		protected override void OnKeyDown(KeyEventArgs e)
+		{
+			base.OnKeyDown(e);
+			if (e.Handled || this.editControl != null)
+				return;
+			if (e.KeyCode == Keys.F2)
+				this.BeginCellEdit(this.activeCell, null);
+			else if (e.KeyCode == Keys.Up || e.KeyCode == Keys.Down)
+				this.MoveActiveRow(e.KeyCode == Keys.Down ? 1 : -1);
+			else if ((e.KeyCode == Keys.Left || e.KeyCode == Keys.Right) && this.activeCell != null)
+				this.PerformAction(e.KeyCode == Keys.Right ? UltraGridAction.NextCell : UltraGridAction.PrevCell);
+			else
+				return;
+			e.Handled = true;
+			this.Invalidate();
+		}
+
+		/// <summary>Typing a character on the active cell puts it in edit mode with that character (not where a click selects rows).</summary>
+		protected override void OnKeyPress(KeyPressEventArgs e)
+		{
+			base.OnKeyPress(e);
+			if (e.Handled || this.editControl != null || this.activeCell == null || char.IsControl(e.KeyChar) || this.GetCellClickAction(this.activeCell.Column) == CellClickAction.RowSelect)
+				return;
+			e.Handled = this.BeginCellEdit(this.activeCell, e.KeyChar.ToString());
+		}
+
+		/// <summary>The grid gets focus with an active row: the first shown row when none is active (not when a click picks the row).</summary>
+		protected override void OnGotFocus(EventArgs e)
+		{
+			base.OnGotFocus(e);
+			if (this.mouseActivating || this.editControl != null || this.ActiveRow != null)
+				return;
+			UltraGridRow first = this.GetLines().OfType<UltraGridRow>().FirstOrDefault(r => r.ListObject != null);
+			if (first != null)
+				this.ActiveRow = first;
+		}
+
+		/// <summary>Leaving the grid updates the active row's changes.</summary>
+		protected override void OnLeave(EventArgs e)
+		{
+			this.EndCellEdit(true);
+			base.OnLeave(e);
+			UltraGridRow row = this.ActiveRow;
+			if (row != null && row.HasPendingUpdate)
+			{
+				row.HasPendingUpdate = false;
+				row.Update();
+			}
 		}
 		public LayoutsCollection Layouts { get; } = new LayoutsCollection();
 	}

@@ -68,11 +68,13 @@ namespace Infragistics.Win.UltraWinGrid
 			return this.Text;
 		}
 
-		/// <summary>The display text of the column's value list item for the value (or of the item of its editor control: combo editor, option set), else the value as text.</summary>
+		/// <summary>The text being typed while the cell is in edit mode; else the display text of the column's value list item for the value (or of the item of its editor control: combo editor, option set), else the value as the column's Format makes it.</summary>
 		public string Text
 		{
 			get
 			{
+				if (this.IsInEditMode && this.Row.Grid != null && this.Row.Grid.EditText != null)
+					return this.Row.Grid.EditText;
 				object value = this.Value;
 				if (this.Column.ValueList != null)
 				{
@@ -86,7 +88,7 @@ namespace Infragistics.Win.UltraWinGrid
 					foreach (ValueListItem item in editorItems)
 						if (object.Equals(item.DataValue, value))
 							return item.DisplayText;
-				return value == null ? string.Empty : value.ToString();
+				return this.Column.GetCellText(this.Row, value);
 			}
 		}
 
@@ -96,9 +98,17 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.Row.Grid.ActiveCell == this; }
 		}
 
+		/// <summary>Whether the cell, its row and its column allow edits and the band (else the layout) doesn't turn updates off.</summary>
 		public bool CanEnterEditMode
 		{
-			get { return this.Activation == Activation.AllowEdit; }
+			get
+			{
+				if (this.Activation != Activation.AllowEdit || this.Row.Activation != Activation.AllowEdit || this.Column.CellActivation != Activation.AllowEdit)
+					return false;
+				UltraGridBand band = this.Row.Band;
+				DefaultableBoolean allowUpdate = band.Override.AllowUpdate != DefaultableBoolean.Default || band.Layout == null ? band.Override.AllowUpdate : band.Layout.Override.AllowUpdate;
+				return allowUpdate != DefaultableBoolean.False;
+			}
 		}
 
 		public bool IsInEditMode { get; private set; }
@@ -109,6 +119,12 @@ namespace Infragistics.Win.UltraWinGrid
 				return false;
 			this.IsInEditMode = true;
 			return true;
+		}
+
+		/// <summary>Edit mode the grid starts itself (also for a filter row cell, whose activation doesn't apply).</summary>
+		internal void EnterEditMode(bool byGrid)
+		{
+			this.IsInEditMode = true;
 		}
 
 		internal void ExitEditMode()

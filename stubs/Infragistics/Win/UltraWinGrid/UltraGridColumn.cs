@@ -127,7 +127,19 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The editor set, else the column's resolved editor.</summary>
 		public EmbeddableEditorBase Editor { get { return this.editor ?? this.EditorResolved; } set { this.editor = value; } }
 		private EmbeddableEditorBase editor;
-		public string Formula { get; set; }
+		/// <summary>The column's formula: the grid's calc manager gives each row's cell its result (at once on a change, unless its frequency is Manual).</summary>
+		public string Formula
+		{
+			get { return this.formula; }
+			set
+			{
+				this.formula = value;
+				UltraGrid grid = this.Band == null || this.Band.Layout == null ? null : this.Band.Layout.Grid;
+				if (grid != null && grid.CalcManager != null)
+					grid.CalcManager.OnGridChanged(grid);
+			}
+		}
+		private string formula;
 		public object MinValue { get; set; }
 		public object MaxValue { get; set; }
 		public object MinValueExclusive { get; set; }

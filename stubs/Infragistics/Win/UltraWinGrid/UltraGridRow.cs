@@ -159,6 +159,9 @@ namespace Infragistics.Win.UltraWinGrid
 			return true;
 		}
 
+		/// <summary>Whether a cell edit changed the row since its last update (the grid updates it when another row becomes active).</summary>
+		internal bool HasPendingUpdate { get; set; }
+
 		/// <summary>Drops the row's uncommitted changes of its list object.</summary>
 		public void CancelUpdate()
 		{
@@ -243,10 +246,16 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
-		/// <summary>The position of the row in its rows collection (the rows keep their list's order).</summary>
+		/// <summary>The position of the row in its rows collection (in the order of its band's sorted columns).</summary>
 		public int Index
 		{
-			get { return this.ListIndex; }
+			get { return this.ParentCollection == null ? -1 : this.ParentCollection.IndexOf(this); }
+		}
+
+		/// <summary>Whether the band's column filters leave the row out (a data row only).</summary>
+		internal bool IsFilteredOut
+		{
+			get { return this.ListObject != null && this.ParentCollection != null && !this.Band.ColumnFilters.MeetsCriteria(this); }
 		}
 
 		/// <summary>The number of rows above this one in the parent chain (0 for a top row).</summary>
@@ -273,10 +282,10 @@ namespace Infragistics.Win.UltraWinGrid
 
 		public bool Hidden { get; set; }
 
-		/// <summary>Hidden itself or in a hidden band.</summary>
+		/// <summary>Hidden itself, in a hidden band, or left out by a filter where the grid hides such rows.</summary>
 		public bool HiddenResolved
 		{
-			get { return this.Hidden || this.Band.HiddenResolved; }
+			get { return this.Hidden || this.Band.HiddenResolved || (this.IsFilteredOut && this.Grid != null && this.Grid.HidesFilteredOutRows(this.Band)); }
 		}
 
 		public int Height { get; set; } = 20;

@@ -47,12 +47,22 @@ namespace Infragistics.Win.UltraWinListView
 			return this.ItemContainerSize;
 		}
 
-		/// <summary>The stand-in does not scroll: the first visible item, at no offset.</summary>
+		/// <summary>The first item (of a row in the iconic views) at the scroll position, and how far its row starts above the top (a negative offset).</summary>
 		public object GetFirstVisibleGroupOrItem(int scrollPosition, out int offset)
 		{
 			offset = 0;
-			VisibleItemsCollection items = this.ListView.VisibleItems;
-			return items.Count > 0 ? items[0] : null;
+			UltraListView listView = this.ListView;
+			VisibleItemsCollection items = listView.VisibleItems;
+			if (items.Count == 0)
+				return null;
+			bool iconic = listView.IsViewIconic;
+			int rowHeight = iconic ? listView.ItemSettingsResolved.GetItemSizeIconic(false).Height : listView.ItemMetrics.ItemHeightList;
+			int perRow = iconic ? System.Math.Max(1, this.ItemContainerSize.Width / System.Math.Max(1, listView.ItemSettingsResolved.GetItemSizeIconic(false).Width)) : 1;
+			if (rowHeight <= 0 || scrollPosition <= 0 || (!iconic && listView.ItemSettingsResolved.IsMultiColumnList))
+				return items[0];
+			int row = System.Math.Min(scrollPosition / rowHeight, (items.Count - 1) / perRow);
+			offset = -(scrollPosition - row * rowHeight);
+			return items[row * perRow];
 		}
 
 		public Size MeasureString(string text, ref AppearanceData appData)

@@ -23,9 +23,10 @@ namespace Infragistics.Win.UltraWinListView
 			return this.ItemHeightList;
 		}
 
+		/// <summary>The default width of an item in the iconic views (a tile, with its text and sub-items beside its image, is three times as wide).</summary>
 		public int GetDefaultIconicColumnWidth(bool includeSpacing)
 		{
-			return this.DefaultIconicColumnWidth;
+			return this.ListView.View == UltraListViewStyle.Tiles ? 3 * this.DefaultIconicColumnWidth : this.DefaultIconicColumnWidth;
 		}
 
 		public int GetDefaultIconicRowHeight(bool includeSpacing)

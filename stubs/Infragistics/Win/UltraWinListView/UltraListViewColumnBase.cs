@@ -51,7 +51,7 @@ namespace Infragistics.Win.UltraWinListView
 		/// <summary>0 or less means the default width.</summary>
 		public int Width { get; set; }
 
-		/// <summary>Sizes the column to its header text and the texts of the list view's items (the main column's item values).</summary>
+		/// <summary>Sizes the column to its header text and the texts of the list view's items (the main column's item values, after the image the list view draws before each).</summary>
 		public void PerformAutoResize()
 		{
 			System.Drawing.Font font = this.Control != null ? this.Control.Font : System.Drawing.SystemFonts.DefaultFont;
@@ -59,14 +59,26 @@ namespace Infragistics.Win.UltraWinListView
 			if (this.Control != null && this is UltraListViewMainColumn)
 				foreach (UltraListViewItem item in this.Control.Items)
 					width = System.Math.Max(width, System.Windows.Forms.TextRenderer.MeasureText(System.Convert.ToString(item.Value), font).Width);
-			this.Width = width + 8;
+			this.Width = width + 8 + (this is UltraListViewMainColumn ? 21 : 0);
 		}
 		public DefaultableBoolean AllowMoving { get; set; }
 		public DefaultableBoolean AllowSizing { get; set; }
 		public DefaultableBoolean AllowSorting { get; set; }
 		public DefaultableBoolean ShowSortIndicators { get; set; }
 		public ColumnAutoSizeMode AutoSizeMode { get; set; }
-		public Sorting Sorting { get; set; }
+		private Sorting sorting;
+
+		/// <summary>How the list view's items are sorted by this column; setting it makes this the column the items are sorted by.</summary>
+		public Sorting Sorting
+		{
+			get { return this.sorting; }
+			set
+			{
+				this.sorting = value;
+				if (this.Control != null)
+					this.Control.OnColumnSortingChanged(this);
+			}
+		}
 		public int VisiblePositionInDetailsView { get; set; }
 		public EmbeddableEditorBase Editor { get; set; }
 		public object EditorComponent { get; set; }

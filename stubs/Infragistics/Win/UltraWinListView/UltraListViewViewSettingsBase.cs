@@ -9,6 +9,20 @@ namespace Infragistics.Win.UltraWinListView
 		/// <summary>A negative size (the initial value) takes the default image size.</summary>
 		public Size ImageSize { get; set; } = new Size(-1, -1);
 		public ImageList ImageList { get; set; }
-		public CheckBoxStyle CheckBoxStyle { get; set; }
+		private CheckBoxStyle checkBoxStyle;
+
+		/// <summary>Whether the view's items show check boxes; a change raises Changed (the list view draws again).</summary>
+		public CheckBoxStyle CheckBoxStyle
+		{
+			get { return this.checkBoxStyle; }
+			set
+			{
+				this.checkBoxStyle = value;
+				if (this.Changed != null)
+					this.Changed(this, System.EventArgs.Empty);
+			}
+		}
+
+		internal event System.EventHandler Changed;
 	}
 }

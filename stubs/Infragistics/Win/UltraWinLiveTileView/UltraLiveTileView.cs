@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a control that shows tiles in captioned groups (drawn plainly: group captions and tile boxes with their text; a click raises TileClick).
+// Stand-in for the vendor control library (not its code): a control that shows tiles in captioned groups (drawn plainly: group captions and tile boxes with their text; a click raises TileClick; a right click selects a tile and shows its application bar).
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
@@ -351,7 +351,9 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			base.OnMouseDown(e);
 		}
 
-		/// <summary>A left click on a tile raises TileClick for it; a right click selects or deselects it and raises TileSelectionChanged.</summary>
+		/// <summary>A left click on a tile raises TileClick for it; a right click selects or deselects it (only it, with
+		/// TileSelection OnlyOne; none when Disabled), raises TileSelectionChanged and shows the application bar for the
+		/// selected tile.</summary>
 		protected override void OnMouseClick(MouseEventArgs e)
 		{
 			base.OnMouseClick(e);
@@ -359,12 +361,17 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			{
 				// A right click on a tile selects it or takes it out of the selection.
 				TileBase selected = this.GetTileFromPoint(e.Location);
-				if (selected == null)
+				if (selected == null || this.TileSelection == TileSelection.Disabled)
 					return;
 				if (!this.selectedTiles.Remove(selected))
+				{
+					if (this.TileSelection == TileSelection.OnlyOne)
+						this.selectedTiles.Clear();
 					this.selectedTiles.Add(selected);
+				}
 				this.Invalidate();
 				this.OnTileSelectionChanged(new TileSelectionChangedEventArgs(this.selectedTiles));
+				this.ShowApplicationBar(this.selectedTiles.Count > 0 ? this.selectedTiles[this.selectedTiles.Count - 1] : null);
 				return;
 			}
 			if (e.Button != MouseButtons.Left)
@@ -372,6 +379,41 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			TileBase tile = this.GetTileFromPoint(e.Location);
 			if (tile != null)
 				this.OnTileClick(new TileClickEventArgs(tile));
+		}
+
+		private FlowLayoutPanel applicationBarPanel;
+
+		/// <summary>The bar along the bottom for the tile: ApplicationBarInitializing fills it (or cancels it); a click on
+		/// one of its buttons raises ApplicationBarButtonClick. Without a selected tile there is no bar.</summary>
+		private void ShowApplicationBar(TileBase tile)
+		{
+			if (this.applicationBarPanel != null)
+			{
+				this.Controls.Remove(this.applicationBarPanel);
+				this.applicationBarPanel.Dispose();
+				this.applicationBarPanel = null;
+			}
+			if (tile == null)
+				return;
+			ApplicationBarInitializingEventArgs initializing = new ApplicationBarInitializingEventArgs(tile, this.ApplicationBar.ShowDefaultButtons);
+			this.OnApplicationBarInitializing(initializing);
+			if (initializing.Cancel)
+				return;
+			FlowLayoutPanel bar = new FlowLayoutPanel { Name = "ApplicationBar", Dock = DockStyle.Bottom, AutoSize = true, Padding = new Padding(TilePadding) };
+			Color backColor = this.ApplicationBar.Appearance.BackColor;
+			bar.BackColor = backColor.IsEmpty ? SystemColors.ControlDark : backColor;
+			foreach (ApplicationBarButton button in initializing.ButtonsLeft)
+			{
+				Button control = new Button { Text = button.Text, Image = button.Appearance.Normal.Image as Image, TextImageRelation = TextImageRelation.ImageAboveText, AutoSize = true };
+				Color foreColor = this.ApplicationBar.ButtonAppearance.Normal.ForeColor;
+				if (!foreColor.IsEmpty)
+					control.ForeColor = foreColor;
+				ApplicationBarButton clicked = button;
+				control.Click += (sender, e) => this.OnApplicationBarButtonClick(new ApplicationBarButtonClickEventArgs(clicked));
+				bar.Controls.Add(control);
+			}
+			this.Controls.Add(bar);
+			this.applicationBarPanel = bar;
 		}
 
 		protected override void OnMouseWheel(MouseEventArgs e)

@@ -17,6 +17,15 @@ namespace Infragistics.Win.UltraWinSchedule
 			if (this.calendarInfo != null)
 				item.CalendarInfo = this.calendarInfo;
 			base.InsertItem(index, item);
+			if (this.calendarInfo != null)
+				this.calendarInfo.OnViewChanged();
+		}
+
+		protected override void RemoveItem(int index)
+		{
+			base.RemoveItem(index);
+			if (this.calendarInfo != null)
+				this.calendarInfo.OnViewChanged();
 		}
 
 		/// <summary>Walks the appointments in order.</summary>

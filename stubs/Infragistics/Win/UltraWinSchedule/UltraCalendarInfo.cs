@@ -94,6 +94,7 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		internal void OnAfterSelectedDateRangeChange()
 		{
+			this.OnViewChanged();
 			if (this.AfterSelectedDateRangeChange != null)
 				this.AfterSelectedDateRangeChange(this, System.EventArgs.Empty);
 		}
@@ -206,11 +207,10 @@ namespace Infragistics.Win.UltraWinSchedule
 				this.BeforeDisplayAppointmentRecurrenceDialog(this, new DisplayAppointmentRecurrenceDialogEventArgs(appointment, appointment.Recurrence != null || appointment.RecurringAppointmentRoot != null));
 		}
 
-		/// <summary>Adds a new appointment for the times and shows it as DisplayAppointmentDialog(appointment) does.</summary>
+		/// <summary>Shows a new appointment for the times as DisplayAppointmentDialog(appointment) does (saving it adds it).</summary>
 		public void DisplayAppointmentDialog(System.DateTime startDateTime, System.DateTime endDateTime, bool allDayEvent)
 		{
 			Appointment appointment = new Appointment(startDateTime, endDateTime) { AllDayEvent = allDayEvent };
-			this.Appointments.Add(appointment);
 			this.DisplayAppointmentDialog(appointment);
 		}
 
@@ -302,7 +302,9 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		/// <summary>Raises BeforeDisplayAppointmentDialog; unless a handler cancels, shows the appointment in a modal dialog
-		/// (the stand-in's: its subject as title, its description, a Recurrence button).</summary>
+		/// (the stand-in's: its subject as title; subject, start, end and description to edit; Save and Close, Cancel, Recurrence).
+		/// Save and Close validates the appointment (ValidateAppointment), shows the message left in the event, then saves
+		/// (a new appointment is added to Appointments) or drops the edits as SaveChanges says, and closes the dialog as CloseDialog says.</summary>
 		public void DisplayAppointmentDialog(Appointment appointment)
 		{
 			DisplayAppointmentDialogEventArgs e = new DisplayAppointmentDialogEventArgs(appointment);
@@ -313,20 +315,73 @@ namespace Infragistics.Win.UltraWinSchedule
 			using (System.Windows.Forms.Form dialog = new System.Windows.Forms.Form())
 			{
 				dialog.Text = appointment.Subject;
-				dialog.Controls.Add(new System.Windows.Forms.TextBox
+				dialog.ClientSize = new System.Drawing.Size(360, 250);
+				System.Windows.Forms.TextBox subject = new System.Windows.Forms.TextBox { Name = "subject", Bounds = new System.Drawing.Rectangle(80, 10, 270, 20) };
+				System.Globalization.DateTimeFormatInfo format = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat;
+				string dateTimeFormat = format.ShortDatePattern + " " + format.ShortTimePattern;
+				System.Windows.Forms.DateTimePicker start = new System.Windows.Forms.DateTimePicker { Name = "start", Bounds = new System.Drawing.Rectangle(80, 40, 270, 20), Format = System.Windows.Forms.DateTimePickerFormat.Custom, CustomFormat = dateTimeFormat };
+				System.Windows.Forms.DateTimePicker end = new System.Windows.Forms.DateTimePicker { Name = "end", Bounds = new System.Drawing.Rectangle(80, 70, 270, 20), Format = System.Windows.Forms.DateTimePickerFormat.Custom, CustomFormat = dateTimeFormat };
+				System.Windows.Forms.TextBox description = new System.Windows.Forms.TextBox { Name = "description", Bounds = new System.Drawing.Rectangle(10, 100, 340, 105), Multiline = true };
+				System.Windows.Forms.Button save = new System.Windows.Forms.Button { Name = "save", Text = "Save and Close", Bounds = new System.Drawing.Rectangle(10, 215, 110, 25) };
+				System.Windows.Forms.Button cancel = new System.Windows.Forms.Button { Name = "cancel", Text = "Cancel", Bounds = new System.Drawing.Rectangle(125, 215, 80, 25), DialogResult = System.Windows.Forms.DialogResult.Cancel };
+				System.Windows.Forms.Button recurrence = new System.Windows.Forms.Button { Name = "recurrence", Text = "Recurrence...", Bounds = new System.Drawing.Rectangle(250, 215, 100, 25) };
+				string[] labels = { "Subject:", "Start time:", "End time:" };
+				for (int i = 0; i < labels.Length; i++)
+					dialog.Controls.Add(new System.Windows.Forms.Label { Text = labels[i], Bounds = new System.Drawing.Rectangle(10, 13 + 30 * i, 70, 20) });
+				dialog.Controls.AddRange(new System.Windows.Forms.Control[] { subject, start, end, description, save, cancel, recurrence });
+				dialog.CancelButton = cancel;
+				System.Action show = () =>
 				{
-					Multiline = true,
-					ReadOnly = true,
-					Dock = System.Windows.Forms.DockStyle.Fill,
-					Text = appointment.Description
-				});
-				System.Windows.Forms.Button recurrence = new System.Windows.Forms.Button { Text = "Recurrence...", Dock = System.Windows.Forms.DockStyle.Bottom };
+					subject.Text = appointment.Subject;
+					start.Value = appointment.StartDateTime;
+					end.Value = appointment.EndDateTime;
+					description.Text = appointment.Description;
+				};
+				show();
 				recurrence.Click += (sender, args) => this.DisplayAppointmentRecurrenceDialog(appointment);
-				dialog.Controls.Add(recurrence);
+				save.Click += (sender, args) =>
+				{
+					string oldSubject = appointment.Subject, oldDescription = appointment.Description;
+					System.DateTime oldStart = appointment.StartDateTime, oldEnd = appointment.EndDateTime;
+					appointment.Subject = subject.Text;
+					appointment.Description = description.Text;
+					appointment.StartDateTime = start.Value;
+					appointment.EndDateTime = end.Value;
+					ValidateAppointmentEventArgs validate = new ValidateAppointmentEventArgs(appointment);
+					if (!this.IsInLogicalDay(appointment.StartDateTime) || !this.IsInLogicalDay(appointment.EndDateTime))
+						validate.Message = string.Format("The appointment's times fall outside the logical day ({0:t} to {1:t}).", System.DateTime.Today.Add(this.LogicalDayOffset), System.DateTime.Today.Add(this.LogicalDayOffset + this.LogicalDayDuration));
+					this.OnValidateAppointment(validate);
+					if (!string.IsNullOrEmpty(validate.Message))
+						System.Windows.Forms.MessageBox.Show(dialog, validate.Message);
+					if (validate.SaveChanges && !this.Appointments.Contains(appointment))
+						this.Appointments.Add(appointment);
+					else if (!validate.SaveChanges)
+					{
+						appointment.Subject = oldSubject;
+						appointment.Description = oldDescription;
+						appointment.StartDateTime = oldStart;
+						appointment.EndDateTime = oldEnd;
+					}
+					this.OnViewChanged();
+					if (validate.CloseDialog)
+						dialog.DialogResult = System.Windows.Forms.DialogResult.OK;
+					else
+						show();
+				};
 				dialog.ShowDialog();
 			}
-			// Closing the dialog saves the appointment, which is validated first.
-			this.OnValidateAppointment(new ValidateAppointmentEventArgs(appointment));
+		}
+
+		/// <summary>Whether the time falls in a logical day (one starting LogicalDayOffset after a midnight and lasting LogicalDayDuration).</summary>
+		private bool IsInLogicalDay(System.DateTime time)
+		{
+			for (int days = -1; days <= 1; days++)
+			{
+				System.DateTime dayStart = time.Date.AddDays(days).Add(this.LogicalDayOffset);
+				if (time >= dayStart && time <= dayStart.Add(this.LogicalDayDuration))
+					return true;
+			}
+			return false;
 		}
 
 		/// <summary>Raised when an appointment is saved from its dialog.</summary>
@@ -382,6 +437,8 @@ namespace Infragistics.Win.UltraWinSchedule
 			{
 				bool changed = (this.activeDay == null) != (value == null) || (value != null && value.Date != this.activeDay.Date);
 				this.activeDay = value;
+				if (changed)
+					this.OnViewChanged();
 				if (changed && this.EventManager.IsEnabled(CalendarInfoEventIds.AfterActiveDayChanged) && this.AfterActiveDayChanged != null)
 					this.AfterActiveDayChanged(this, new AfterActiveDayChangedEventArgs(value));
 			}
@@ -409,8 +466,39 @@ namespace Infragistics.Win.UltraWinSchedule
 			get { return this.holidays; }
 		}
 
-		public FirstDayOfWeek FirstDayOfWeek { get; set; } = FirstDayOfWeek.Default;
-		public System.Globalization.CalendarWeekRule WeekRule { get; set; } = System.Globalization.CalendarWeekRule.FirstDay;
+		private FirstDayOfWeek firstDayOfWeek = FirstDayOfWeek.Default;
+
+		/// <summary>The day the weeks start on (Default: the culture's); the views lay their weeks out again from it.</summary>
+		public FirstDayOfWeek FirstDayOfWeek
+		{
+			get { return this.firstDayOfWeek; }
+			set
+			{
+				this.firstDayOfWeek = value;
+				this.OnViewChanged();
+			}
+		}
+
+		/// <summary>Raised when what the views show changed: the selected or active day, the first day of the week, the appointments.</summary>
+		internal event System.EventHandler ViewChanged;
+
+		internal void OnViewChanged()
+		{
+			if (this.ViewChanged != null)
+				this.ViewChanged(this, System.EventArgs.Empty);
+		}
+		private System.Globalization.CalendarWeekRule weekRule = System.Globalization.CalendarWeekRule.FirstDay;
+
+		/// <summary>Which week is the year's first (numbering the weeks the views show).</summary>
+		public System.Globalization.CalendarWeekRule WeekRule
+		{
+			get { return this.weekRule; }
+			set
+			{
+				this.weekRule = value;
+				this.OnViewChanged();
+			}
+		}
 		public SelectType SelectTypeDay { get; set; }
 
 		private DaysOfWeekCollection daysOfWeek = new DaysOfWeekCollection();
@@ -443,7 +531,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 			Week week;
 			if (!this.weeks.TryGetValue(firstDate.Date, out week))
-				this.weeks[firstDate.Date] = week = new Week(firstDate);
+				this.weeks[firstDate.Date] = week = new Week(firstDate) { CalendarInfo = this };
 			return week;
 		}
 

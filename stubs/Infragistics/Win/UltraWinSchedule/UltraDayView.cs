@@ -31,8 +31,103 @@ namespace Infragistics.Win.UltraWinSchedule
 		public TimeSlot GetTimeSlotFromTime(System.DateTime time) { /* the slot holding the time of day */ foreach (TimeSlot slot in this.TimeSlots) if (time.TimeOfDay >= slot.StartTime - System.DateTime.MinValue && time.TimeOfDay < slot.EndTime - System.DateTime.MinValue) return slot; return null; }
 		private readonly InViewColumnsCollection inViewColumns = new InViewColumnsCollection();
 
-		public AllDayEventAreaScrolling AllDayEventAreaScrolling { get; set; }
-		public int AllDayEventAreaPreferredMaxHeight { get; set; }
+		private AllDayEventAreaScrolling allDayEventAreaScrolling;
+		private int allDayEventAreaPreferredMaxHeight;
+
+		/// <summary>How the all-day event area scrolls events that don't fit: None (they are cut off), scroll buttons, or a scroll bar.</summary>
+		public AllDayEventAreaScrolling AllDayEventAreaScrolling
+		{
+			get { return this.allDayEventAreaScrolling; }
+			set { this.allDayEventAreaScrolling = value; this.allDayScroll = 0; this.Invalidate(); }
+		}
+
+		/// <summary>The height the all-day event area grows to at most (0: a third of the control).</summary>
+		public int AllDayEventAreaPreferredMaxHeight
+		{
+			get { return this.allDayEventAreaPreferredMaxHeight; }
+			set { this.allDayEventAreaPreferredMaxHeight = value; this.Invalidate(); }
+		}
+
+		private const int AllDayLineHeight = 18;
+		private const int ScrollWidth = 16;
+		private int allDayScroll;
+		private System.Windows.Forms.VScrollBar allDayScrollBar;
+
+		/// <summary>The all-day events of the day in the owner's column.</summary>
+		private System.Collections.Generic.List<Appointment> AllDayEvents(System.DateTime day, string key)
+		{
+			System.Collections.Generic.List<Appointment> events = new System.Collections.Generic.List<Appointment>();
+			foreach (Appointment appointment in this.CalendarInfo.Appointments)
+				if (appointment.AllDayEvent && (appointment.OwnerKey ?? string.Empty) == key && appointment.StartDateTime < day.AddDays(1) && appointment.EndDateTime > day)
+					events.Add(appointment);
+			return events;
+		}
+
+		/// <summary>The most all-day events a column has.</summary>
+		private int AllDayLines
+		{
+			get
+			{
+				int lines = 0;
+				foreach (VisibleDay day in this.VisibleDays)
+					foreach (Owner owner in this.ShownOwners())
+						lines = System.Math.Max(lines, this.AllDayEvents(day.Date, owner.Key).Count);
+				return lines;
+			}
+		}
+
+		/// <summary>The all-day event area's height: its lines, at most the preferred maximum height.</summary>
+		private int AllDayAreaHeight
+		{
+			get
+			{
+				int lines = this.AllDayLines;
+				if (lines == 0)
+					return 0;
+				int max = this.allDayEventAreaPreferredMaxHeight > 0 ? this.allDayEventAreaPreferredMaxHeight : this.ClientSize.Height / 3;
+				return System.Math.Min(lines * AllDayLineHeight + 2, System.Math.Max(max, AllDayLineHeight + 2));
+			}
+		}
+
+		/// <summary>Whether all-day events are cut off by the area's height and the area scrolls (by buttons or a scroll bar).</summary>
+		private bool AllDayScrolls(out bool bar)
+		{
+			bar = this.allDayEventAreaScrolling == AllDayEventAreaScrolling.ScrollBars || this.allDayEventAreaScrolling == AllDayEventAreaScrolling.ScrollButtonsAndScrollBars || this.allDayEventAreaScrolling == AllDayEventAreaScrolling.VerticalAndHorizontal;
+			int lines = this.AllDayLines;
+			return this.allDayEventAreaScrolling != AllDayEventAreaScrolling.None && lines > 0 && lines * AllDayLineHeight + 2 > this.AllDayAreaHeight;
+		}
+
+		/// <summary>The top of the time slots, below the day headers and the all-day event area.</summary>
+		private int SlotsTop
+		{
+			get { return HeaderHeight + this.AllDayAreaHeight; }
+		}
+
+		/// <summary>The scroll bar (or buttons) of the all-day event area are shown where its events don't fit.</summary>
+		private void ArrangeAllDayScrolling()
+		{
+			bool bar;
+			bool scrolls = this.AllDayScrolls(out bar);
+			int lines = this.AllDayLines, shown = System.Math.Max(1, (this.AllDayAreaHeight - 2) / AllDayLineHeight);
+			this.allDayScroll = scrolls ? System.Math.Max(0, System.Math.Min(this.allDayScroll, lines - shown)) : 0;
+			if (scrolls && bar && this.allDayScrollBar == null)
+			{
+				this.allDayScrollBar = new System.Windows.Forms.VScrollBar();
+				this.allDayScrollBar.ValueChanged += (sender, e) => { this.allDayScroll = System.Math.Max(0, this.allDayScrollBar.Value); this.Invalidate(); };
+				this.Controls.Add(this.allDayScrollBar);
+			}
+			if (this.allDayScrollBar == null)
+				return;
+			this.allDayScrollBar.Visible = scrolls && bar;
+			if (!this.allDayScrollBar.Visible)
+				return;
+			this.allDayScrollBar.Bounds = new System.Drawing.Rectangle(this.ClientSize.Width - ScrollWidth, HeaderHeight, ScrollWidth, this.AllDayAreaHeight);
+			int scroll = this.allDayScroll;
+			this.allDayScrollBar.Value = 0;
+			this.allDayScrollBar.Maximum = lines - 1;
+			this.allDayScrollBar.LargeChange = System.Math.Min(shown, lines);
+			this.allDayScrollBar.Value = System.Math.Min(scroll, lines - 1);
+		}
 		public DayViewGroupingStyle GroupingStyle { get; set; }
 		public DayViewColumnScrolling ColumnScrolling { get; set; }
 		public DefaultableBoolean AllowColumnResizing { get; set; }
@@ -274,13 +369,10 @@ namespace Infragistics.Win.UltraWinSchedule
 			}
 		}
 
-		/// <summary>The owners whose slots are shown: the visible owners (the unassigned owner when none is visible).</summary>
+		/// <summary>The owners whose slots are shown: the visible owners, the unassigned owner first where it is visible (it alone when none is visible).</summary>
 		private System.Collections.Generic.List<Owner> ShownOwners()
 		{
-			System.Collections.Generic.List<Owner> owners = new System.Collections.Generic.List<Owner>();
-			foreach (Owner owner in this.CalendarInfo.Owners)
-				if (owner.Visible)
-					owners.Add(owner);
+			System.Collections.Generic.List<Owner> owners = new System.Collections.Generic.List<Owner>(this.CalendarInfo.VisibleOwners);
 			if (owners.Count == 0)
 				owners.Add(this.CalendarInfo.Owners.UnassignedOwner);
 			return owners;
@@ -294,10 +386,10 @@ namespace Infragistics.Win.UltraWinSchedule
 			VisibleDaysCollection days = this.VisibleDays;
 			System.Collections.Generic.List<Owner> owners = this.ShownOwners();
 			int columns = days.Count * owners.Count;
-			if (point.X < DescriptorWidth || point.Y < HeaderHeight || columns == 0)
+			if (point.X < DescriptorWidth || point.Y < this.SlotsTop || columns == 0)
 				return false;
 			int column = (point.X - DescriptorWidth) / System.Math.Max(1, (this.ClientSize.Width - DescriptorWidth) / columns);
-			int slot = this.TopSlotIndex + (point.Y - HeaderHeight) / SlotHeight;
+			int slot = this.TopSlotIndex + (point.Y - this.SlotsTop) / SlotHeight;
 			if (column >= columns || slot >= this.TimeSlots.Count)
 				return false;
 			time = days[column / owners.Count].Date.Add(this.TimeSlots[slot].StartTime.TimeOfDay);
@@ -328,9 +420,99 @@ namespace Infragistics.Win.UltraWinSchedule
 			return this.SlotTimeFromPoint(point);
 		}
 
+		/// <summary>The appointments (not all-day) shown in the columns, each with its bounds: in its day's and owner's column,
+		/// from its start to its end (within the day), overlapping ones side by side.</summary>
+		private System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>> AppointmentLayout()
+		{
+			System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>> layout = new System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>>();
+			VisibleDaysCollection days = this.VisibleDays;
+			System.Collections.Generic.List<Owner> owners = this.ShownOwners();
+			int width = System.Math.Max(1, (this.ClientSize.Width - DescriptorWidth) / System.Math.Max(1, days.Count * owners.Count));
+			double slotMinutes = (int)this.timeSlotInterval;
+			double topMinutes = this.TimeSlots.Count == 0 ? 0 : this.TimeSlots[this.TopSlotIndex].StartTime.TimeOfDay.TotalMinutes;
+			int slotsTop = this.SlotsTop;
+			for (int column = 0; column < days.Count * owners.Count; column++)
+			{
+				System.DateTime day = days[column / owners.Count].Date;
+				string key = owners[column % owners.Count].Key;
+				System.Collections.Generic.List<Appointment> shown = new System.Collections.Generic.List<Appointment>();
+				foreach (Appointment appointment in this.CalendarInfo.Appointments)
+					if (!appointment.AllDayEvent && (appointment.OwnerKey ?? string.Empty) == key && appointment.StartDateTime < day.AddDays(1) && appointment.EndDateTime > day)
+						shown.Add(appointment);
+				shown.Sort((a, b) => a.StartDateTime.CompareTo(b.StartDateTime));
+				// Each appointment takes the first lane free at its start.
+				System.Collections.Generic.List<System.DateTime> laneEnds = new System.Collections.Generic.List<System.DateTime>();
+				int[] lanes = new int[shown.Count];
+				for (int i = 0; i < shown.Count; i++)
+				{
+					int lane = laneEnds.FindIndex(end => end <= shown[i].StartDateTime);
+					if (lane < 0)
+					{
+						lane = laneEnds.Count;
+						laneEnds.Add(shown[i].EndDateTime);
+					}
+					else
+						laneEnds[lane] = shown[i].EndDateTime;
+					lanes[i] = lane;
+				}
+				int laneWidth = System.Math.Max(1, (width - 8) / System.Math.Max(1, laneEnds.Count));
+				for (int i = 0; i < shown.Count; i++)
+				{
+					double from = (shown[i].StartDateTime < day ? 0 : (shown[i].StartDateTime - day).TotalMinutes) - topMinutes;
+					double to = (shown[i].EndDateTime > day.AddDays(1) ? 24 * 60 : (shown[i].EndDateTime - day).TotalMinutes) - topMinutes;
+					int top = slotsTop + (int)(from * SlotHeight / slotMinutes), bottom = slotsTop + (int)(to * SlotHeight / slotMinutes);
+					layout.Add(new System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>(shown[i],
+						new System.Drawing.Rectangle(DescriptorWidth + column * width + 6 + lanes[i] * laneWidth, top, laneWidth - 1, System.Math.Max(4, bottom - top))));
+				}
+			}
+			return layout;
+		}
+
+		/// <summary>The appointment drawn at the point (the last drawn on top); its bottom edge resizes it.</summary>
+		protected override Appointment AppointmentFromPoint(System.Drawing.Point point, out bool atEndEdge)
+		{
+			atEndEdge = false;
+			if (point.Y < this.SlotsTop)
+				return null;
+			System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>> layout = this.AppointmentLayout();
+			for (int i = layout.Count - 1; i >= 0; i--)
+				if (layout[i].Value.Contains(point))
+				{
+					atEndEdge = point.Y >= layout[i].Value.Bottom - 4;
+					return layout[i].Key;
+				}
+			return null;
+		}
+
+		protected override System.Drawing.Rectangle AppointmentBounds(Appointment appointment)
+		{
+			foreach (System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle> shown in this.AppointmentLayout())
+				if (shown.Key == appointment)
+					return shown.Value;
+			return System.Drawing.Rectangle.Empty;
+		}
+
+		/// <summary>The up or down scroll button of the all-day event area (at its right edge).</summary>
+		private System.Drawing.Rectangle AllDayScrollButton(bool up)
+		{
+			int half = this.AllDayAreaHeight / 2;
+			return new System.Drawing.Rectangle(this.ClientSize.Width - ScrollWidth, up ? HeaderHeight : HeaderHeight + half, ScrollWidth, half);
+		}
+
 		protected override void OnMouseDown(System.Windows.Forms.MouseEventArgs e)
 		{
 			base.OnMouseDown(e);
+			if (this.InAppointmentGesture)
+				return;
+			bool bar;
+			if (this.AllDayScrolls(out bar) && !bar && (this.AllDayScrollButton(true).Contains(e.Location) || this.AllDayScrollButton(false).Contains(e.Location)))
+			{
+				// A scroll button moves the all-day events a line.
+				this.allDayScroll += this.AllDayScrollButton(true).Contains(e.Location) ? -1 : 1;
+				this.ArrangeAllDayScrolling();
+				this.Invalidate();
+				return;
+			}
 			System.DateTime? time = e.Button == System.Windows.Forms.MouseButtons.Left ? this.SlotTimeFromPoint(e.Location) : null;
 			if (time != null)
 			{
@@ -354,6 +536,15 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 			base.OnMouseDoubleClick(e);
 			this.dragging = false;
+			bool atEndEdge;
+			Appointment shown = this.AppointmentFromPoint(e.Location, out atEndEdge);
+			if (shown != null)
+			{
+				// A double click on an appointment opens its dialog.
+				this.CalendarInfo.DisplayAppointmentDialog(shown);
+				this.Invalidate();
+				return;
+			}
 			if (!this.AutoAppointmentCreate || this.SlotTimeFromPoint(e.Location) == null)
 				return;
 			DateTimeRange range = this.SelectedTimeSlotRange;
@@ -362,6 +553,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			if (owner != null && owner != this.CalendarInfo.Owners.UnassignedOwner)
 				appointment.Owner = owner;
 			this.CalendarInfo.DisplayAppointmentDialog(appointment);
+			this.Invalidate();
 		}
 
 		protected override void OnMouseUp(System.Windows.Forms.MouseEventArgs e)
@@ -391,7 +583,33 @@ namespace Infragistics.Win.UltraWinSchedule
 				System.Windows.Forms.TextRenderer.DrawText(g, text, this.Font, header, this.ForeColor);
 			}
 			int top = this.TopSlotIndex;
-			for (int slot = top, y = HeaderHeight; slot < this.TimeSlots.Count && y < this.ClientSize.Height; slot++, y += SlotHeight)
+			// The all-day events of each column, a line each from the scrolled line on, under the headers.
+			this.ArrangeAllDayScrolling();
+			int area = this.AllDayAreaHeight;
+			bool bar;
+			bool scrolls = this.AllDayScrolls(out bar), buttons = scrolls && !bar;
+			System.Drawing.Region clip = g.Clip;
+			g.SetClip(new System.Drawing.Rectangle(DescriptorWidth, HeaderHeight, this.ClientSize.Width - DescriptorWidth - (scrolls ? ScrollWidth : 0), area));
+			for (int column = 0; column < days.Count * owners.Count; column++)
+			{
+				System.Collections.Generic.List<Appointment> events = this.AllDayEvents(days[column / owners.Count].Date, owners[column % owners.Count].Key);
+				for (int i = this.allDayScroll; i < events.Count; i++)
+				{
+					System.Drawing.Rectangle box = new System.Drawing.Rectangle(DescriptorWidth + column * width + 2, HeaderHeight + 1 + (i - this.allDayScroll) * AllDayLineHeight, width - 5, AllDayLineHeight - 2);
+					g.FillRectangle(System.Drawing.Brushes.LightSteelBlue, box);
+					g.DrawRectangle(System.Drawing.Pens.SteelBlue, box.X, box.Y, box.Width - 1, box.Height - 1);
+					System.Windows.Forms.TextRenderer.DrawText(g, events[i].Subject, this.Font, box, System.Drawing.Color.Black, System.Windows.Forms.TextFormatFlags.EndEllipsis | System.Windows.Forms.TextFormatFlags.VerticalCenter);
+				}
+			}
+			g.Clip = clip;
+			if (buttons)
+			{
+				System.Windows.Forms.ControlPaint.DrawScrollButton(g, this.AllDayScrollButton(true), System.Windows.Forms.ScrollButton.Up, System.Windows.Forms.ButtonState.Normal);
+				System.Windows.Forms.ControlPaint.DrawScrollButton(g, this.AllDayScrollButton(false), System.Windows.Forms.ScrollButton.Down, System.Windows.Forms.ButtonState.Normal);
+			}
+			if (area > 0)
+				g.DrawLine(System.Drawing.SystemPens.ControlDark, 0, HeaderHeight + area - 1, this.ClientSize.Width, HeaderHeight + area - 1);
+			for (int slot = top, y = this.SlotsTop; slot < this.TimeSlots.Count && y < this.ClientSize.Height; slot++, y += SlotHeight)
 			{
 				System.TimeSpan start = this.TimeSlots[slot].StartTime.TimeOfDay;
 				System.Windows.Forms.TextRenderer.DrawText(g, System.DateTime.Today.Add(start).ToShortTimeString(), this.Font, new System.Drawing.Rectangle(0, y, DescriptorWidth, SlotHeight), this.ForeColor);
@@ -403,6 +621,16 @@ namespace Infragistics.Win.UltraWinSchedule
 					g.FillRectangle(selected ? System.Drawing.SystemBrushes.Highlight : System.Drawing.Brushes.White, cell);
 					g.DrawRectangle(System.Drawing.Pens.LightGray, cell);
 				}
+			}
+			// The appointments over the slots: a box with the subject, the selected ones framed.
+			foreach (System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle> shown in this.AppointmentLayout())
+			{
+				System.Drawing.Rectangle box = shown.Value;
+				g.FillRectangle(System.Drawing.Brushes.LightSteelBlue, box);
+				bool selected = this.CalendarInfo.SelectedAppointments.Contains(shown.Key);
+				g.DrawRectangle(selected ? System.Drawing.Pens.Black : System.Drawing.Pens.SteelBlue, box.X, box.Y, box.Width - 1, box.Height - 1);
+				System.Windows.Forms.TextRenderer.DrawText(g, shown.Key.Subject, this.Font, box, System.Drawing.Color.Black,
+					System.Windows.Forms.TextFormatFlags.WordBreak | System.Windows.Forms.TextFormatFlags.EndEllipsis);
 			}
 		}
 	}

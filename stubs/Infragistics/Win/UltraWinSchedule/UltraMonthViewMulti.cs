@@ -117,9 +117,20 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 			base.OnMouseDown(e);
 			Infragistics.Shared.ISelectionManager manager = this as Infragistics.Shared.ISelectionManager;
-			if (manager == null || e.Button != System.Windows.Forms.MouseButtons.Left)
+			if (e.Button != System.Windows.Forms.MouseButtons.Left)
 				return;
 			MonthViewMulti.DayUIElement day = this.FindElement<MonthViewMulti.DayUIElement>(this.UIElement, e.Location, false);
+			if (manager == null)
+			{
+				// The control selects the clicked day itself (Ctrl adds it to the selection) and makes it the active day.
+				if (day == null || !day.Day.Enabled)
+					return;
+				if ((System.Windows.Forms.Control.ModifierKeys & System.Windows.Forms.Keys.Control) == 0)
+					this.CalendarInfo.ClearSelectedDays(null);
+				day.Day.Selected = true;
+				this.CalendarInfo.ActivateDay(day.Day.Date);
+				return;
+			}
 			MonthViewMulti.WeekUIElement week = day == null ? this.FindElement<MonthViewMulti.WeekUIElement>(this.UIElement, e.Location, false) : null;
 			Infragistics.Shared.ISelectableItem item = day != null ? (Infragistics.Shared.ISelectableItem)day.Day : week != null ? week.Week : null;
 			this.dragItem = this.lastDragItem = item;
@@ -241,6 +252,12 @@ namespace Infragistics.Win.UltraWinSchedule
 			return new System.Drawing.Size(columns * monthWidth + border.Width, rows * monthHeight + border.Height);
 		}
 
+		/// <summary>A change of the calendar (its first day of the week, selected days) lays the months out again.</summary>
+		protected override void OnCalendarViewChanged()
+		{
+			this.Relayout();
+		}
+
 		private void Relayout()
 		{
 			if (this.element != null)
@@ -270,8 +287,10 @@ namespace Infragistics.Win.UltraWinSchedule
 				if (text != null)
 				{
 					MonthViewMulti.DayUIElement day = element as MonthViewMulti.DayUIElement;
+					if (day != null && !day.IsTrailingDay && day.Day.Selected)
+						g.FillRectangle(System.Drawing.SystemBrushes.Highlight, day.Rect);
 					bool grey = day != null && (day.IsTrailingDay || !day.Day.Enabled);
-					System.Windows.Forms.TextRenderer.DrawText(g, text.Text, this.Font, text.Rect, grey ? System.Drawing.SystemColors.GrayText : this.ForeColor,
+					System.Windows.Forms.TextRenderer.DrawText(g, text.Text, this.Font, text.Rect, grey ? System.Drawing.SystemColors.GrayText : day != null && !day.IsTrailingDay && day.Day.Selected ? System.Drawing.SystemColors.HighlightText : this.ForeColor,
 						System.Windows.Forms.TextFormatFlags.HorizontalCenter | System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.SingleLine);
 				}
 				this.Paint(g, child);

@@ -90,8 +90,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			date = date.Date;
 			if (!scrollToTop && date >= first && date < first.AddDays(7 * this.WeeksShown))
 				return;
-			int back = ((int)date.DayOfWeek - (int)System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek + 7) % 7;
-			System.DateTime newFirst = date.AddDays(-back);
+			System.DateTime newFirst = this.CalendarInfo.GetDateForFirstDayOfWeek(date);
 			if (newFirst == first)
 				return;
 			BeforeScrollEventArgs before = new BeforeScrollEventArgs(newFirst);
@@ -112,11 +111,76 @@ namespace Infragistics.Win.UltraWinSchedule
 			{
 				if (this.scrolledFirstDate.HasValue)
 					return this.scrolledFirstDate.Value;
-				System.DateTime today = System.DateTime.Today;
-				System.DateTime start = this is UltraWeekView ? today : new System.DateTime(today.Year, today.Month, 1);
-				int back = ((int)start.DayOfWeek - (int)System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek + 7) % 7;
-				return start.AddDays(-back);
+				// The week (or month) of the anchor date (today, or the last active day that was out of view), from the calendar's first day of the week.
+				System.DateTime start = this is UltraWeekView ? this.anchorDate : new System.DateTime(this.anchorDate.Year, this.anchorDate.Month, 1);
+				return this.CalendarInfo.GetDateForFirstDayOfWeek(start);
 			}
+		}
+
+		private System.DateTime anchorDate = System.DateTime.Today;
+
+		/// <summary>An active day out of view brings its week (or month) into view; the weeks start on the calendar's first day of the week.</summary>
+		protected override void OnCalendarViewChanged()
+		{
+			if (this.scrolledFirstDate.HasValue)
+				this.scrolledFirstDate = this.CalendarInfo.GetDateForFirstDayOfWeek(this.scrolledFirstDate.Value);
+			Day active = this.CalendarInfo.ActiveDay;
+			System.DateTime first = this.FirstShownDate;
+			if (active != null && (active.Date < first || active.Date >= first.AddDays(7 * this.WeeksShown)))
+			{
+				this.anchorDate = active.Date;
+				this.scrolledFirstDate = null;
+			}
+			base.OnCalendarViewChanged();
+		}
+
+		/// <summary>The date of the day under the point (midnight; null outside the days), so that a drag moves appointments by days.</summary>
+		public override System.DateTime? DateTimeFromPoint(System.Drawing.Point point)
+		{
+			Day day = this.GetDayFromPoint(point.X, point.Y);
+			return day == null ? (System.DateTime?)null : day.Date;
+		}
+
+		/// <summary>A click on a day (not on an appointment) makes it the calendar's active and selected day and takes the focus.</summary>
+		protected override void OnMouseDown(System.Windows.Forms.MouseEventArgs e)
+		{
+			base.OnMouseDown(e);
+			this.Focus();
+			Day day = e.Button == System.Windows.Forms.MouseButtons.Left && !this.InAppointmentGesture ? this.GetDayFromPoint(e.X, e.Y) : null;
+			if (day == null)
+				return;
+			this.CalendarInfo.ClearSelectedDays(null);
+			this.CalendarInfo.GetDay(day.Date, true).Selected = true;
+			this.CalendarInfo.ActivateDay(day.Date);
+		}
+
+		/// <summary>The arrow keys reach the view's key mappings.</summary>
+		protected override bool IsInputKey(System.Windows.Forms.Keys keyData)
+		{
+			System.Windows.Forms.Keys key = keyData & System.Windows.Forms.Keys.KeyCode;
+			return key == System.Windows.Forms.Keys.Left || key == System.Windows.Forms.Keys.Right || key == System.Windows.Forms.Keys.Up || key == System.Windows.Forms.Keys.Down || base.IsInputKey(keyData);
+		}
+
+		/// <summary>A key performs the action of the first of the view's key mappings for it whose required states the view is in and whose disallowed states it is not.</summary>
+		protected override void OnKeyDown(System.Windows.Forms.KeyEventArgs e)
+		{
+			base.OnKeyDown(e);
+			KeyActionMappingsBase mappings = this is UltraWeekView ? (KeyActionMappingsBase)((UltraWeekView)this).KeyActionMappings : this is UltraMonthViewSingle ? ((UltraMonthViewSingle)this).KeyActionMappings : null;
+			if (mappings == null || e.Handled)
+				return;
+			long state = this.DayState;
+			foreach (KeyActionMappingBase mapping in mappings)
+				if (mapping.KeyCode == e.KeyCode && (state & mapping.StateRequired) == mapping.StateRequired && (state & mapping.StateDisallowed) == 0)
+				{
+					e.Handled = this.PerformDayAction(mapping.ActionCode.ToString());
+					return;
+				}
+		}
+
+		protected override Appointment AppointmentFromPoint(System.Drawing.Point point, out bool atEndEdge)
+		{
+			atEndEdge = false;
+			return this.GetAppointmentFromPoint(point.X, point.Y);
 		}
 
 		private int WeeksShown
@@ -219,13 +283,20 @@ namespace Infragistics.Win.UltraWinSchedule
 					System.DateTime date = this.FirstShownDate.AddDays(row * 7 + column);
 					System.Drawing.Rectangle bounds = new System.Drawing.Rectangle(column * cell.Width, HeaderHeight + row * cell.Height, cell.Width, cell.Height);
 					g.DrawRectangle(System.Drawing.SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
-					System.Windows.Forms.TextRenderer.DrawText(g, date.ToString("d"), this.Font, new System.Drawing.Rectangle(bounds.X + 2, bounds.Y, bounds.Width - 4, LineHeight), this.ForeColor, flags);
+					// The calendar's active day shows its date line highlighted.
+					bool active = this.CalendarInfo.ActiveDay != null && this.CalendarInfo.ActiveDay.Date == date;
+					if (active)
+						g.FillRectangle(System.Drawing.SystemBrushes.Highlight, bounds.X + 1, bounds.Y + 1, bounds.Width - 2, LineHeight - 1);
+					System.Windows.Forms.TextRenderer.DrawText(g, date.ToString("d"), this.Font, new System.Drawing.Rectangle(bounds.X + 2, bounds.Y, bounds.Width - 4, LineHeight), active ? System.Drawing.SystemColors.HighlightText : this.ForeColor, flags);
 					System.Collections.Generic.List<object> activities = this.GetActivities(date);
 					for (int i = 0; i < activities.Count; i++)
 					{
 						object activity = activities[i];
 						string text = activity is Holiday ? ((Holiday)activity).Name : activity is Appointment ? ((Appointment)activity).Subject : ((Note)activity).Description;
-						System.Windows.Forms.TextRenderer.DrawText(g, text, this.Font, new System.Drawing.Rectangle(bounds.X + 4, bounds.Y + (i + 1) * LineHeight, bounds.Width - 6, LineHeight), this.ForeColor, flags);
+						System.Drawing.Rectangle line = new System.Drawing.Rectangle(bounds.X + 4, bounds.Y + (i + 1) * LineHeight, bounds.Width - 6, LineHeight);
+						if (activity is Appointment && this.CalendarInfo.SelectedAppointments.Contains((Appointment)activity))
+							g.DrawRectangle(System.Drawing.SystemPens.Highlight, line.X, line.Y, line.Width - 1, line.Height - 1);
+						System.Windows.Forms.TextRenderer.DrawText(g, text, this.Font, line, this.ForeColor, flags);
 					}
 				}
 			}

@@ -8,11 +8,35 @@ namespace Infragistics.Win.UltraWinSchedule
 	{
 		private UltraCalendarInfo calendarInfo;
 
-		/// <summary>The calendar shown; a control given none makes its own.</summary>
+		/// <summary>The calendar shown; a control given none makes its own. The control follows the calendar's changes of what the views show.</summary>
 		public UltraCalendarInfo CalendarInfo
 		{
-			get { return this.calendarInfo ?? (this.calendarInfo = new UltraCalendarInfo()); }
-			set { this.calendarInfo = value; }
+			get
+			{
+				if (this.calendarInfo == null)
+					this.CalendarInfo = new UltraCalendarInfo();
+				return this.calendarInfo;
+			}
+			set
+			{
+				if (this.calendarInfo != null)
+					this.calendarInfo.ViewChanged -= this.OnCalendarViewChanged;
+				this.calendarInfo = value;
+				if (value != null)
+					value.ViewChanged += this.OnCalendarViewChanged;
+				this.OnCalendarViewChanged();
+			}
+		}
+
+		private void OnCalendarViewChanged(object sender, System.EventArgs e)
+		{
+			this.OnCalendarViewChanged();
+		}
+
+		/// <summary>Called when the calendar changed what the views show (selected or active day, first day of the week, appointments): draws again.</summary>
+		protected virtual void OnCalendarViewChanged()
+		{
+			this.Invalidate();
 		}
 
 		private UltraCalendarLook calendarLook;

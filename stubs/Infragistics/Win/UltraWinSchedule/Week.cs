@@ -9,7 +9,6 @@ namespace Infragistics.Win.UltraWinSchedule
 		internal Week(DateTime firstDate)
 		{
 			this.FirstDate = firstDate.Date;
-			this.WeekNumber = CultureInfo.CurrentCulture.Calendar.GetWeekOfYear(firstDate, CalendarWeekRule.FirstDay, CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek);
 			this.Year = new Year(firstDate.Year);
 		}
 
@@ -25,7 +24,19 @@ namespace Infragistics.Win.UltraWinSchedule
 		bool Infragistics.Shared.ISelectableItem.IsSelectable { get { return this.Enabled; } }
 		bool Infragistics.Shared.ISelectableItem.IsSelected { get { return false; } }
 		bool Infragistics.Shared.ISelectableItem.IsTabStop { get { return false; } }
-		public int WeekNumber { get; private set; }
+		/// <summary>The calendar the week was had from: its WeekRule and first day of the week number the weeks.</summary>
+		internal UltraCalendarInfo CalendarInfo { get; set; }
+
+		/// <summary>The week's number in its year, by the calendar's week rule and first day of the week (else the culture's first day, counting from January 1).</summary>
+		public int WeekNumber
+		{
+			get
+			{
+				return this.CalendarInfo == null
+					? CultureInfo.CurrentCulture.Calendar.GetWeekOfYear(this.FirstDate, CalendarWeekRule.FirstDay, CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek)
+					: CultureInfo.CurrentCulture.Calendar.GetWeekOfYear(this.FirstDate, this.CalendarInfo.WeekRule, this.CalendarInfo.FirstDayOfWeekResolved);
+			}
+		}
 		public Year Year { get; private set; }
 		public bool Enabled { get; set; } = true;
 	}

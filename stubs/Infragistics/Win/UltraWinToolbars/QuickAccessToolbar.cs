@@ -7,7 +7,11 @@ namespace Infragistics.Win.UltraWinToolbars
 		{
 			this.NonInheritedTools = new ToolsCollection { LookupManager = manager };
 			this.ContextMenuTools = new ToolsCollection { LookupManager = manager };
+			this.manager = manager;
 		}
+
+		private readonly UltraToolbarsManager manager;
+		private QuickAccessToolbarLocation location;
 
 		/// <summary>The toolbar's tools (the stand-in inherits none, so its own).</summary>
 		public ToolsCollection Tools
@@ -18,7 +22,17 @@ namespace Infragistics.Win.UltraWinToolbars
 		/// <summary>The tools its context menu offers to add.</summary>
 		public ToolsCollection ContextMenuTools { get; private set; }
 
-		public QuickAccessToolbarLocation Location { get; set; }
+		/// <summary>Above or below the ribbon's tabs and groups; a change moves the toolbar there.</summary>
+		public QuickAccessToolbarLocation Location
+		{
+			get { return this.location; }
+			set
+			{
+				this.location = value;
+				if (this.manager != null)
+					this.manager.RequestRefresh();
+			}
+		}
 
 		public Infragistics.Win.Notifications.NotificationBadgeSettings NotificationBadgeSettings { get; } = new Infragistics.Win.Notifications.NotificationBadgeSettings();
 

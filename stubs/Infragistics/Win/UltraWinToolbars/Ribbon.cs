@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): the ribbon of a toolbars manager: its tabs, application menu and quick access toolbar (kept as set; the stand-in draws no ribbon).
+// Stand-in for the vendor control library (not its code): the ribbon of a toolbars manager: its tabs, application menu and quick access toolbar (shown by the manager's top dock area, see RibbonView).
 using System.Drawing;
 
 namespace Infragistics.Win.UltraWinToolbars
@@ -30,14 +30,38 @@ namespace Infragistics.Win.UltraWinToolbars
 					return;
 				this.selectedTab = value;
 				if (this.manager != null)
+				{
 					this.manager.OnAfterRibbonTabSelected(value);
+					this.manager.RequestRefresh();
+				}
 			}
 		}
 
 		public string Caption { get; set; }
 
-		public bool Visible { get; set; }
-		public Image ApplicationMenuButtonImage { get; set; }
+		private bool visible;
+		private bool isMinimized;
+		private Image applicationMenuButtonImage;
+		private string fileMenuButtonCaption;
+
+		private void Changed()
+		{
+			if (this.manager != null)
+				this.manager.RequestRefresh();
+		}
+
+		/// <summary>Whether the top dock area shows the ribbon.</summary>
+		public bool Visible
+		{
+			get { return this.visible; }
+			set { this.visible = value; this.Changed(); }
+		}
+
+		public Image ApplicationMenuButtonImage
+		{
+			get { return this.applicationMenuButtonImage; }
+			set { this.applicationMenuButtonImage = value; this.Changed(); }
+		}
 		public RibbonTabCollection Tabs { get; private set; }
 		public ApplicationMenu ApplicationMenu { get; private set; }
 		public QuickAccessToolbar QuickAccessToolbar { get; private set; }
@@ -59,8 +83,18 @@ namespace Infragistics.Win.UltraWinToolbars
 		/// <summary>What shows the ribbon's and quick access toolbar's customization dialog (none: they cannot be customized).</summary>
 		public Infragistics.Win.SupportDialogs.RibbonCustomizationProvider.IRibbonCustomizationProvider RibbonCustomizationProvider { get; set; }
 
-		public string FileMenuButtonCaption { get; set; }
-		public bool IsMinimized { get; set; }
+		public string FileMenuButtonCaption
+		{
+			get { return this.fileMenuButtonCaption; }
+			set { this.fileMenuButtonCaption = value; this.Changed(); }
+		}
+
+		/// <summary>A minimized ribbon shows only its tabs; a click on a tab drops its groups down.</summary>
+		public bool IsMinimized
+		{
+			get { return this.isMinimized; }
+			set { this.isMinimized = value; this.Changed(); }
+		}
 
 		private Appearance fileMenuButtonAppearance;
 		private Appearance fileMenuButtonActiveAppearance;
@@ -84,8 +118,22 @@ namespace Infragistics.Win.UltraWinToolbars
 			get { return this.fileMenuButtonHotTrackAppearance ?? (this.fileMenuButtonHotTrackAppearance = new Appearance()); }
 			set { this.fileMenuButtonHotTrackAppearance = value; }
 		}
-		public FileMenuStyle FileMenuStyle { get; set; }
-		public TabItemAreaDisplayStyle TabItemAreaDisplayStyle { get; set; }
+		private FileMenuStyle fileMenuStyle;
+
+		/// <summary>Which application menu the file menu button drops down.</summary>
+		public FileMenuStyle FileMenuStyle
+		{
+			get { return this.fileMenuStyle; }
+			set { this.fileMenuStyle = value; this.Changed(); }
+		}
+		private TabItemAreaDisplayStyle tabItemAreaDisplayStyle;
+
+		/// <summary>Whether the tabs always show or are hidden until the user drops them down (AutoHide).</summary>
+		public TabItemAreaDisplayStyle TabItemAreaDisplayStyle
+		{
+			get { return this.tabItemAreaDisplayStyle; }
+			set { this.tabItemAreaDisplayStyle = value; this.Changed(); }
+		}
 		public ApplicationMenu2010 ApplicationMenu2010 { get; } = new ApplicationMenu2010();
 	}
 }

@@ -25,6 +25,8 @@ namespace Infragistics.Win.UltraWinToolbars
 			if (this.manager != null)
 				group.Tools.LookupManager = this.manager;
 			base.InsertItem(index, group);
+			if (this.manager != null)
+				this.manager.RequestRefresh();
 		}
 
 		/// <summary>The manager of the tab the groups belong to, handed on to their tools.</summary>

@@ -24,6 +24,8 @@ namespace Infragistics.Win.UltraWinToolbars
 		{
 			tab.Groups.Manager = this.manager;
 			base.InsertItem(index, tab);
+			if (this.manager != null)
+				this.manager.RequestRefresh();
 		}
 
 		public RibbonTab this[string key]

@@ -5,13 +5,38 @@ namespace Infragistics.Win.UltraWinToolbars
 	{
 		private readonly AppearancesSmall appearancesSmall = new AppearancesSmall();
 
-		public string Caption { get; set; }
+		private string caption;
+		private bool visible = true;
+		private bool enabled = true;
+
+		/// <summary>The tool whose settings these are; a change of caption, visibility or enabled state reaches where its manager shows it.</summary>
+		internal ToolBase Owner { get; set; }
+
+		private void Changed()
+		{
+			if (this.Owner != null && this.Owner.ToolbarsManager != null)
+				this.Owner.ToolbarsManager.RequestRefresh();
+		}
+
+		public string Caption
+		{
+			get { return this.caption; }
+			set { this.caption = value; this.Changed(); }
+		}
 		/// <summary>The letters that pick it from the keyboard when key tips show.</summary>
 		public string KeyTip { get; set; }
-		public bool Visible { get; set; } = true;
+		public bool Visible
+		{
+			get { return this.visible; }
+			set { this.visible = value; this.Changed(); }
+		}
 		/// <summary>The tool's width where the tool has one (combo boxes, text boxes); 0 until set.</summary>
 		public int Width { get; set; }
-		public bool Enabled { get; set; } = true;
+		public bool Enabled
+		{
+			get { return this.enabled; }
+			set { this.enabled = value; this.Changed(); }
+		}
 		public bool Spring { get; set; }
 		public object Tag { get; set; }
 		public string ToolTipText { get; set; }

@@ -13,7 +13,19 @@ namespace Infragistics.Win.UltraWinToolbars
 			this.OptionSetKey = optionSetKey;
 		}
 
-		public bool Checked { get; set; }
+		private bool isChecked;
+
+		/// <summary>Whether the button is down; a change shows where the manager shows the tool.</summary>
+		public bool Checked
+		{
+			get { return this.isChecked; }
+			set
+			{
+				this.isChecked = value;
+				if (this.ToolbarsManager != null)
+					this.ToolbarsManager.RequestRefresh();
+			}
+		}
 		public string OptionSetKey { get; set; }
 	}
 }

@@ -9,6 +9,7 @@ namespace Infragistics.Win.UltraWinToolbars
 		protected ToolBase(string key)
 		{
 			this.Key = key;
+			this.sharedProps.Owner = this;
 		}
 
 		public string Key { get; private set; }

@@ -36,12 +36,29 @@ namespace Infragistics.Win.UltraWinToolbars
 			ToolBase tool = this.RootManager.Tools[key];
 			this.tools.Add(tool);
 			this.SetOwningMenu(tool);
+			this.Changed();
 			return tool;
 		}
 
 		public void Clear()
 		{
 			this.tools.Clear();
+			this.Changed();
+		}
+
+		/// <summary>A tool added or removed shows where the manager shows these tools.</summary>
+		private void Changed()
+		{
+			UltraToolbarsManager root = this.RootManager;
+			if (root != null)
+				root.RequestRefresh();
+		}
+
+		/// <summary>Takes the tool of the key out (the quick access toolbar's menu unchecking a tool).</summary>
+		internal void Remove(string key)
+		{
+			this.tools.RemoveAll(t => SameKey(t.Key, key));
+			this.Changed();
 		}
 
 		public int Count
@@ -82,6 +99,7 @@ namespace Infragistics.Win.UltraWinToolbars
 				tool.ToolbarsManager = this.manager;
 			this.tools.Add(tool);
 			this.SetOwningMenu(tool);
+			this.Changed();
 		}
 
 		public void AddRange(ToolBase[] tools)

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a toolbar that shows one of its task pane tools at a time (kept as set; the stand-in's dock areas list its tools like a toolbar's).
+// Stand-in for the vendor control library (not its code): a toolbar that shows one of its task pane tools at a time (its dock area shows the selected tool's control below a header that picks the tool, see TaskPaneView).
 namespace Infragistics.Win.UltraWinToolbars
 {
 	public class UltraTaskPaneToolbar : UltraToolbar
@@ -20,6 +20,8 @@ namespace Infragistics.Win.UltraWinToolbars
 			{
 				this.selectedTaskPaneTool = value;
 				this.SelectedTaskPaneToolKey = value == null ? null : value.Key;
+				if (this.NonInheritedTools.LookupManager != null)
+					this.NonInheritedTools.LookupManager.RequestRefresh();
 			}
 		}
 		private TaskPaneTool selectedTaskPaneTool;

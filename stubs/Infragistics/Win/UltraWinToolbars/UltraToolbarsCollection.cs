@@ -53,6 +53,8 @@ namespace Infragistics.Win.UltraWinToolbars
 					if (tool.ToolbarsManager == null)
 						tool.ToolbarsManager = this.Manager;
 			}
+			if (this.Manager != null)
+				this.Manager.RequestRefresh();
 		}
 
 		public IEnumerator<UltraToolbar> GetEnumerator()

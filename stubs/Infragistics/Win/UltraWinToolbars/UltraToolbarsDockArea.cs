@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): the strip along a form edge where toolbars dock (its docked toolbars are shown as a plain menu strip).
+// Stand-in for the vendor control library (not its code): the strip along a form edge where toolbars dock (its docked toolbars are shown as plain menu strips, shown again when the manager's tools change; the top one also holds the ribbon and the navigation toolbar).
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinToolbars
@@ -24,45 +24,142 @@ namespace Infragistics.Win.UltraWinToolbars
 		}
 
 		public int InitialResizeAreaExtent { get; set; }
-		public UltraToolbarsManager ToolbarsManager { get; set; }
 		public bool UseAppStyling { get; set; } = true;
 
-		/// <summary>The manager's toolbars docked at this area's edge are shown as a plain menu strip: a popup menu tool drops down its tools, any other tool raises the manager's ToolClick.</summary>
+		private UltraToolbarsManager toolbarsManager;
+		private bool rebuildPending;
+
+		/// <summary>The manager whose toolbars (and, on the top area, ribbon) the area shows; the area shows them again when the manager's tools change.</summary>
+		public UltraToolbarsManager ToolbarsManager
+		{
+			get { return this.toolbarsManager; }
+			set
+			{
+				if (this.toolbarsManager != null)
+					this.toolbarsManager.LayoutChanged -= this.OnManagerLayoutChanged;
+				this.toolbarsManager = value;
+				if (value != null)
+					value.LayoutChanged += this.OnManagerLayoutChanged;
+			}
+		}
+
+		/// <summary>A change (tools added at Load, a caption, the ribbon's tab) is shown once the current event is done.</summary>
+		private void OnManagerLayoutChanged(object sender, System.EventArgs e)
+		{
+			if (this.rebuildPending || !this.IsHandleCreated || this.IsDisposed)
+				return;
+			this.rebuildPending = true;
+			this.BeginInvoke((MethodInvoker)this.Rebuild);
+		}
+
+		protected override void Dispose(bool disposing)
+		{
+			if (disposing)
+				this.ToolbarsManager = null;
+			base.Dispose(disposing);
+		}
+
+		private int builtWidth = -1;
+
+		/// <summary>A top or bottom area made wider or narrower wraps its toolbars again.</summary>
+		protected override void OnSizeChanged(System.EventArgs e)
+		{
+			base.OnSizeChanged(e);
+			if ((this.Dock == DockStyle.Top || this.Dock == DockStyle.Bottom) && this.builtWidth >= 0 && this.builtWidth != this.Width)
+				this.OnManagerLayoutChanged(this, e);
+		}
+
 		protected override void OnCreateControl()
 		{
 			base.OnCreateControl();
-			if (this.ToolbarsManager == null)
+			this.Rebuild();
+		}
+
+		/// <summary>Shows the ribbon (top area, while the ribbon is visible), then each visible toolbar docked at this area's edge as a plain menu strip
+		/// (a popup menu tool drops down its tools, a combo box tool is a combo box, any other tool raises the manager's ToolClick), then the navigation toolbar.</summary>
+		private void Rebuild()
+		{
+			this.rebuildPending = false;
+			if (this.ToolbarsManager == null || this.IsDisposed)
 				return;
-			MenuStrip strip = new MenuStrip();
-			strip.Dock = DockStyle.Fill;
+			// The old rows go once the new ones are made (controls hosted by the navigation toolbar move to the new row first).
+			Control[] old = new Control[this.Controls.Count];
+			this.Controls.CopyTo(old, 0);
+			this.Controls.Clear();
+			this.builtWidth = this.Width;
+			bool vertical = this.Dock == DockStyle.Left || this.Dock == DockStyle.Right;
+			System.Collections.Generic.List<Control> rows = new System.Collections.Generic.List<Control>();
+			if (this.dockedPosition == DockedPosition.Top && this.ToolbarsManager.Ribbon.Visible)
+				rows.Add(new RibbonView(this.ToolbarsManager));
+			System.Collections.Generic.List<UltraToolbar> toolbars = new System.Collections.Generic.List<UltraToolbar>();
 			foreach (UltraToolbar toolbar in this.ToolbarsManager.Toolbars)
+				if (toolbar.DockedPosition == this.dockedPosition && toolbar.Visible)
+					toolbars.Add(toolbar);
+			toolbars.Sort((x, y) => x.DockedRow.CompareTo(y.DockedRow));
+			foreach (UltraToolbar toolbar in toolbars)
 			{
-				if (toolbar.DockedPosition != this.dockedPosition)
-					continue;
-				foreach (ToolBase instance in toolbar.NonInheritedTools)
+				if (toolbar is UltraTaskPaneToolbar)
 				{
-					ToolsCollection tools = this.ToolbarsManager.Tools;
-					ToolBase tool = tools.Exists(instance.Key) ? tools[instance.Key] : instance;
-					ToolStripMenuItem item = new ToolStripMenuItem(tool.SharedProps.Caption ?? tool.Key);
-					tool.ShownItem = item;
-					if (tool is PopupMenuTool)
-					{
-						string key = tool.Key;
-						item.DropDownItems.Add(new ToolStripSeparator());
-						item.DropDownOpening += (sender, e) => this.ToolbarsManager.FillMenu((ToolStripDropDownMenu)item.DropDown, key);
-					}
-					else
-					{
-						item.Click += (sender, e) => this.ToolbarsManager.ClickTool(tool);
-					}
-					strip.Items.Add(item);
+					rows.Add(new TaskPaneView(this.ToolbarsManager, (UltraTaskPaneToolbar)toolbar));
+					continue;
 				}
+				ToolbarStrip strip = new ToolbarStrip(this.ToolbarsManager, toolbar, vertical);
+				if (strip.Items.Count > 0)
+					rows.Add(strip);
 			}
-			if (strip.Items.Count == 0)
+			if (this.dockedPosition == DockedPosition.Top && this.ToolbarsManager.NavigationToolbar.Visible)
+				rows.Add(this.CreateNavigationToolbar());
+			foreach (Control row in old)
+				row.Dispose();
+			int extent = 0;
+			for (int i = rows.Count - 1; i >= 0; i--)
+			{
+				rows[i].Dock = vertical ? DockStyle.Left : DockStyle.Top;
+				this.Controls.Add(rows[i]);
+				if (rows[i] is ToolbarStrip && !vertical)
+				{
+					rows[i].AutoSize = false;
+					rows[i].Height = rows[i].GetPreferredSize(new System.Drawing.Size(this.Width, 0)).Height;
+				}
+				extent += rows[i] is TaskPaneView ? (vertical ? rows[i].Width : rows[i].Height) : vertical ? rows[i].PreferredSize.Width : rows[i].Height;
+			}
+			if (rows.Count == 0)
 				return;
-			this.Controls.Add(strip);
-			if (this.Dock == DockStyle.Top || this.Dock == DockStyle.Bottom)
-				this.Height = strip.PreferredSize.Height;
+			if (vertical)
+				this.Width = extent;
+			else
+				this.Height = extent;
+		}
+
+		private readonly System.Collections.Generic.Dictionary<string, Control> hostedControls = new System.Collections.Generic.Dictionary<string, Control>();
+
+		/// <summary>The manager's navigation toolbar as a row along the top: back and forward buttons (moving through its history), then the controls its container tools name.</summary>
+		private Panel CreateNavigationToolbar()
+		{
+			NavigationToolbar toolbar = this.ToolbarsManager.NavigationToolbar;
+			Panel row = new Panel { Dock = DockStyle.Top, Height = 30, Padding = new Padding(2) };
+			Panel hosted = new Panel { Dock = DockStyle.Fill };
+			Button back = new Button { Text = "\u25C0", Dock = DockStyle.Left, Width = 30, FlatStyle = FlatStyle.Flat };
+			Button forward = new Button { Text = "\u25B6", Dock = DockStyle.Left, Width = 30, FlatStyle = FlatStyle.Flat };
+			back.Click += (sender, e) => toolbar.NavigateBy(-1);
+			forward.Click += (sender, e) => toolbar.NavigateBy(1);
+			row.Controls.Add(hosted);
+			row.Controls.Add(forward);
+			row.Controls.Add(back);
+			foreach (ToolBase tool in toolbar.NonInheritedTools)
+			{
+				ControlContainerTool container = tool as ControlContainerTool;
+				Control control = container != null ? this.ToolbarsManager.FindControl(container.ControlName) : null;
+				// A rebuild drops the old row first: the control it hosted is taken from there.
+				if (control == null && container != null)
+					this.hostedControls.TryGetValue(container.ControlName, out control);
+				if (control == null)
+					continue;
+				this.hostedControls[container.ControlName] = control;
+				control.Parent = hosted;
+				control.Dock = DockStyle.Fill;
+			}
+			return row;
 		}
 	}
 }

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): manages tools (state buttons, list, popup control and color picker tools) and shows its popup menu tools as context menus of the controls given to SetContextMenuUltra.
+// Stand-in for the vendor control library (not its code): manages tools (state buttons, list, popup control and color picker tools), shows its popup menu tools as context menus of the controls given to SetContextMenuUltra, and has its dock areas show its toolbars and ribbon again when they change.
 using System;
 using System.ComponentModel;
 using System.Drawing;
@@ -169,19 +169,43 @@ namespace Infragistics.Win.UltraWinToolbars
 		public bool Office2007UICompatibility { get; set; } = true;
 		public Infragistics.Win.Notifications.NotificationBadgeSettings NotificationBadgeSettings { get; } = new Infragistics.Win.Notifications.NotificationBadgeSettings();
 		public IUIElementCreationFilter CreationFilter { get; set; }
-		public IUIElementDrawFilter DrawFilter { get; set; }
+		private IUIElementDrawFilter drawFilter;
+
+		/// <summary>Called as the dock areas draw their toolbars and the separators between tool groups.</summary>
+		public IUIElementDrawFilter DrawFilter
+		{
+			get { return this.drawFilter; }
+			set { this.drawFilter = value; this.RequestRefresh(); }
+		}
 		public Size ImageSizeSmall { get; set; }
 		/// <summary>The image lists that integer tool images index.</summary>
 		public ImageList ImageListLarge { get; set; }
 		public ImageList ImageListSmall { get; set; }
 
-		/// <summary>Layout is held off between these (the stand-in lays nothing out).</summary>
-		public void BeginUpdate()
+		private int updateCount;
+
+		/// <summary>Raised (once per change made outside BeginUpdate/EndUpdate) when what the dock areas show changes: tools, captions, toolbars, the ribbon.</summary>
+		internal event System.EventHandler LayoutChanged;
+
+		/// <summary>Tells the dock areas to show the tools again (held off between BeginUpdate and EndUpdate).</summary>
+		internal void RequestRefresh()
 		{
+			if (this.updateCount == 0 && this.LayoutChanged != null)
+				this.LayoutChanged(this, System.EventArgs.Empty);
 		}
 
+		/// <summary>Holds the dock areas' layout off until EndUpdate.</summary>
+		public void BeginUpdate()
+		{
+			this.updateCount++;
+		}
+
+		/// <summary>The dock areas show the tools as they now are.</summary>
 		public void EndUpdate()
 		{
+			if (this.updateCount > 0)
+				this.updateCount--;
+			this.RequestRefresh();
 		}
 		public Color ImageTransparentColor { get; set; }
 
@@ -255,6 +279,14 @@ namespace Infragistics.Win.UltraWinToolbars
 				foreach (ToolBase shown in toolbar.NonInheritedTools)
 					if (shown != popup && shown is PopupMenuTool && shown.Key == popup.Key)
 						instances.AddRange(((PopupMenuTool)shown).Tools);
+			this.AddMenuItems(menu, instances);
+			this.OnPopupMenuCreated(menu, popup);
+			return true;
+		}
+
+		/// <summary>One menu item for each visible tool of the instances (by the manager's tool of its key), separators before tools that start a group.</summary>
+		internal void AddMenuItems(ToolStripDropDownMenu menu, System.Collections.Generic.IEnumerable<ToolBase> instances)
+		{
 			foreach (ToolBase instance in instances)
 			{
 				ToolBase tool = this.tools.Exists(instance.Key) ? this.tools[instance.Key] : instance;
@@ -274,6 +306,7 @@ namespace Infragistics.Win.UltraWinToolbars
 				}
 				ToolStripMenuItem item = new ToolStripMenuItem(tool.SharedProps.Caption ?? tool.Key);
 				item.Enabled = tool.SharedProps.Enabled;
+				item.Checked = tool is StateButtonTool && ((StateButtonTool)tool).Checked;
 				Appearance appearance = tool.SharedProps.AppearancesSmall.Appearance;
 				if (appearance != null)
 					item.Image = appearance.Image as Image;
@@ -289,8 +322,48 @@ namespace Infragistics.Win.UltraWinToolbars
 				item.Click += (sender, args) => this.ClickTool(tool);
 				menu.Items.Add(item);
 			}
-			this.OnPopupMenuCreated(menu, popup);
-			return true;
+		}
+
+		/// <summary>Raises BeforeApplicationMenuDropDown; true when a handler cancelled the drop-down.</summary>
+		internal bool OnBeforeApplicationMenuDropDown()
+		{
+			CancelEventArgs e = new CancelEventArgs();
+			if (this.BeforeApplicationMenuDropDown != null)
+				this.BeforeApplicationMenuDropDown(this, e);
+			return e.Cancel;
+		}
+
+		internal void OnAfterApplicationMenuDropDown()
+		{
+			if (this.AfterApplicationMenuDropDown != null)
+				this.AfterApplicationMenuDropDown(this, System.EventArgs.Empty);
+		}
+
+		internal void OnAfterApplicationMenuCloseUp()
+		{
+			if (this.AfterApplicationMenuCloseUp != null)
+				this.AfterApplicationMenuCloseUp(this, System.EventArgs.Empty);
+		}
+
+		/// <summary>Raises BeforeRibbonTabDropDown (a tab of the minimized ribbon); true when a handler cancelled it.</summary>
+		internal bool OnBeforeRibbonTabDropDown(RibbonTab tab)
+		{
+			BeforeRibbonTabDropDownEventArgs e = new BeforeRibbonTabDropDownEventArgs(tab);
+			if (this.BeforeRibbonTabDropDown != null)
+				this.BeforeRibbonTabDropDown(this, e);
+			return e.Cancel;
+		}
+
+		internal void OnAfterRibbonTabDropDown(RibbonTab tab)
+		{
+			if (this.AfterRibbonTabDropDown != null)
+				this.AfterRibbonTabDropDown(this, new RibbonTabEventArgs(tab));
+		}
+
+		internal void OnAfterRibbonTabCloseUp(RibbonTab tab)
+		{
+			if (this.AfterRibbonTabCloseUp != null)
+				this.AfterRibbonTabCloseUp(this, new RibbonTabEventArgs(tab));
 		}
 
 		/// <summary>The creation filter sees the client area element of each popup menu that drops down.</summary>
@@ -388,7 +461,7 @@ namespace Infragistics.Win.UltraWinToolbars
 		}
 
 		/// <summary>The control with the name among the controls of the container the manager docks in.</summary>
-		private Control FindControl(string name)
+		internal Control FindControl(string name)
 		{
 			if (this.DockWithinContainer == null || string.IsNullOrEmpty(name))
 				return null;

@@ -18,6 +18,12 @@ namespace Infragistics.Win.UltraWinTree
 			}
 		}
 
+		/// <summary>The levels that have an override, with it.</summary>
+		internal IEnumerable<KeyValuePair<int, Override>> Made
+		{
+			get { return this.overrides; }
+		}
+
 		internal Override Find(int level)
 		{
 			Override value;

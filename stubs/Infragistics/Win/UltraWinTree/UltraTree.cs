@@ -147,10 +147,25 @@ namespace Infragistics.Win.UltraWinTree
 		public Image ExpansionIndicatorImageExpanded { get; set; }
 		public Image ExpansionIndicatorImageExpandedHotTracked { get; set; }
 		public Size ExpansionIndicatorSize { get; set; }
-		public IUIElementDrawFilter DrawFilter { get; set; }
-		public IUIElementCreationFilter CreationFilter { get; set; }
+		private IUIElementDrawFilter drawFilter;
+		private IUIElementCreationFilter creationFilter;
+
+		/// <summary>Asked at each phase of drawing each element of the tree (setting it draws the tree again).</summary>
+		public IUIElementDrawFilter DrawFilter
+		{
+			get { return this.drawFilter; }
+			set { this.drawFilter = value; this.Invalidate(); }
+		}
+
+		/// <summary>Asked before and after the children of each element of the tree are made (setting it draws the tree again).</summary>
+		public IUIElementCreationFilter CreationFilter
+		{
+			get { return this.creationFilter; }
+			set { this.creationFilter = value; this.Invalidate(); }
+		}
 		public ViewStyle ViewStyle { get; set; }
-		public int Indent { get; set; }
+		/// <summary>The pixels each level of nodes is indented by.</summary>
+		public int Indent { get; set; } = NodeIndent;
 		public UltraTreeNodeCell ActiveCell { get; set; }
 		public UpdateMode UpdateMode { get; set; }
 
@@ -520,6 +535,16 @@ namespace Infragistics.Win.UltraWinTree
 			XmlDocument document = new XmlDocument();
 			XmlElement root = document.CreateElement("UltraTree");
 			document.AppendChild(root);
+			XmlElement treeOverride = document.CreateElement("Override");
+			SaveOverride(treeOverride, this.treeOverride);
+			root.AppendChild(treeOverride);
+			foreach (KeyValuePair<int, Override> level in this.nodeLevelOverrides.Made)
+			{
+				XmlElement levelOverride = document.CreateElement("LevelOverride");
+				levelOverride.SetAttribute("Level", level.Key.ToString(System.Globalization.CultureInfo.InvariantCulture));
+				SaveOverride(levelOverride, level.Value);
+				root.AppendChild(levelOverride);
+			}
 			foreach (UltraTreeNode node in this.nodes)
 				SaveNode(document, root, node);
 			return document;
@@ -537,23 +562,37 @@ namespace Infragistics.Win.UltraWinTree
 			if (node.Expanded)
 				element.SetAttribute("Expanded", "True");
 			if (node.HasOverride)
-			{
-				SaveSetting(element, "AllowCopy", node.Override.AllowCopy);
-				SaveSetting(element, "AllowCut", node.Override.AllowCut);
-				SaveSetting(element, "AllowDelete", node.Override.AllowDelete);
-				SaveSetting(element, "AllowPaste", node.Override.AllowPaste);
-				SaveSetting(element, "LabelEdit", node.Override.LabelEdit);
-			}
+				SaveOverride(element, node.Override);
 			parent.AppendChild(element);
 			if (node.HasNodes)
 				foreach (UltraTreeNode child in node.Nodes)
 					SaveNode(document, element, child);
 		}
 
-		private static void SaveSetting(XmlElement element, string name, DefaultableBoolean value)
+		/// <summary>The override settings a layout keeps (those left at their default are not written).</summary>
+		private static readonly string[] SavedSettings = { "AllowCopy", "AllowCut", "AllowDelete", "AllowPaste", "LabelEdit", "Multiline", "MaxLabelWidth", "MaxLabelHeight", "NodeSpacingBefore", "NodeSpacingAfter" };
+
+		private static void SaveOverride(XmlElement element, Override settings)
 		{
-			if (value != DefaultableBoolean.Default)
-				element.SetAttribute(name, value.ToString());
+			foreach (string name in SavedSettings)
+			{
+				object value = typeof(Override).GetProperty(name).GetValue(settings, null);
+				if (!Equals(value, Activator.CreateInstance(value.GetType())))
+					element.SetAttribute(name, Convert.ToString(value, System.Globalization.CultureInfo.InvariantCulture));
+			}
+		}
+
+		/// <summary>Sets each kept setting from the element's attribute, or back to its default where the element has none.</summary>
+		private static void LoadOverride(XmlElement element, Override settings)
+		{
+			foreach (string name in SavedSettings)
+			{
+				System.Reflection.PropertyInfo property = typeof(Override).GetProperty(name);
+				object value = !element.HasAttribute(name) ? Activator.CreateInstance(property.PropertyType)
+					: property.PropertyType.IsEnum ? Enum.Parse(property.PropertyType, element.GetAttribute(name))
+					: Convert.ChangeType(element.GetAttribute(name), property.PropertyType, System.Globalization.CultureInfo.InvariantCulture);
+				property.SetValue(settings, value, null);
+			}
 		}
 
 		public void LoadFromXml(string fileName)
@@ -577,11 +616,18 @@ namespace Infragistics.Win.UltraWinTree
 			this.selectedNodes.Clear();
 			this.activeNode = null;
 			this.nodes.Clear();
+			LoadOverride(document.CreateElement("Override"), this.treeOverride);
+			foreach (KeyValuePair<int, Override> level in this.nodeLevelOverrides.Made)
+				LoadOverride(document.CreateElement("LevelOverride"), level.Value);
 			foreach (XmlNode child in document.DocumentElement.ChildNodes)
 			{
 				XmlElement element = child as XmlElement;
 				if (element != null && element.Name == "Node")
 					LoadNode(this.nodes, element);
+				else if (element != null && element.Name == "Override")
+					LoadOverride(element, this.treeOverride);
+				else if (element != null && element.Name == "LevelOverride")
+					LoadOverride(element, this.nodeLevelOverrides[int.Parse(element.GetAttribute("Level"), System.Globalization.CultureInfo.InvariantCulture)]);
 			}
 			this.Invalidate();
 		}
@@ -594,11 +640,7 @@ namespace Infragistics.Win.UltraWinTree
 			if (element.HasAttribute("Tag"))
 				node.Tag = element.GetAttribute("Tag");
 			node.Expanded = element.GetAttribute("Expanded") == "True";
-			node.Override.AllowCopy = LoadSetting(element, "AllowCopy");
-			node.Override.AllowCut = LoadSetting(element, "AllowCut");
-			node.Override.AllowDelete = LoadSetting(element, "AllowDelete");
-			node.Override.AllowPaste = LoadSetting(element, "AllowPaste");
-			node.Override.LabelEdit = LoadSetting(element, "LabelEdit");
+			LoadOverride(element, node.Override);
 			nodes.Add(node);
 			foreach (XmlNode child in element.ChildNodes)
 			{
@@ -606,13 +648,6 @@ namespace Infragistics.Win.UltraWinTree
 				if (childElement != null && childElement.Name == "Node")
 					LoadNode(node.Nodes, childElement);
 			}
-		}
-
-		private static DefaultableBoolean LoadSetting(XmlElement element, string name)
-		{
-			return element.HasAttribute(name)
-				? (DefaultableBoolean)Enum.Parse(typeof(DefaultableBoolean), element.GetAttribute(name))
-				: DefaultableBoolean.Default;
 		}
 
 		internal void OnAfterCheckSynchronizationComplete(IList<UltraTreeNode> affectedNodes)
@@ -669,6 +704,8 @@ namespace Infragistics.Win.UltraWinTree
 		// mouse wheel scrolls.
 		private const int NodeIndent = 16;
 		private int scrollOffset;
+		private int contentHeight;
+		private int thumbDrag = -1;
 		private UltraTreeNode dragNode;
 		private Point dragStart;
 
@@ -689,11 +726,12 @@ namespace Infragistics.Win.UltraWinTree
 				heights[i] = this.GetNodeSpacingBefore(visible[i]) + this.GetLabelHeight(visible[i]) + this.GetNodeSpacingAfter(visible[i]);
 				total += heights[i];
 			}
+			this.contentHeight = total;
 			this.scrollOffset = Math.Max(0, Math.Min(this.scrollOffset, total - this.ClientSize.Height));
 			int top = -this.scrollOffset;
 			for (int i = 0; i < visible.Count; i++)
 			{
-				int indent = visible[i].Level * NodeIndent;
+				int indent = visible[i].Level * this.Indent;
 				visible[i].Bounds = new Rectangle(indent, top, Math.Max(0, this.ClientSize.Width - indent), heights[i]);
 				top += heights[i];
 			}
@@ -794,7 +832,12 @@ namespace Infragistics.Win.UltraWinTree
 		/// <summary>The element covering the tree.</summary>
 		public UIElement UIElement
 		{
-			get { return this.RootElement; }
+			get
+			{
+				UIElement root = this.RootElement;
+				root.DirtyChildElements(false);
+				return root;
+			}
 		}
 
 		/// <summary>Measures and draws the nodes again.</summary>
@@ -818,17 +861,130 @@ namespace Infragistics.Win.UltraWinTree
 
 		private sealed class TreeUIElement : ControlUIElementBase
 		{
+			private readonly UltraTree tree;
+
 			public TreeUIElement(UltraTree tree) : base(tree, tree, false)
+			{
+				this.tree = tree;
+			}
+
+			protected override void PositionChildElements()
+			{
+				this.ChildElements.Clear();
+				this.tree.CreateElements(this);
+			}
+		}
+
+		/// <summary>The element of one node's line (the node is its context): the area before the node (expansion indicator, check box), then its selectable area (its text).</summary>
+		private sealed class TreeNodeUIElement : UIElement
+		{
+			public TreeNodeUIElement(UIElement parent, UltraTreeNode node) : base(parent)
+			{
+				this.PrimaryContext = node;
+			}
+		}
+
+		/// <summary>The element of a node's check box.</summary>
+		private sealed class NodeCheckBoxUIElement : UIElement
+		{
+			public NodeCheckBoxUIElement(UIElement parent) : base(parent)
 			{
 			}
 		}
+
+		private const int ScrollBarWidth = 16;
+
+		/// <summary>Asks the creation filter before an element's children are made (true skips the tree's own), makes them, asks it after, then does the same for each child still there.</summary>
+		private void CreateElements(UIElement element)
+		{
+			IUIElementCreationFilter filter = this.CreationFilter;
+			if (filter == null || !filter.BeforeCreateChildElements(element))
+				this.CreateDefaultChildElements(element);
+			if (filter != null)
+				filter.AfterCreateChildElements(element);
+			foreach (UIElement child in new List<UIElement>(element.ChildElements))
+				if (child.Parent == element)
+					this.CreateElements(child);
+		}
+
+		/// <summary>The tree's own children of an element, placed inside its rectangle: the node area and (while the nodes are taller than the tree) a vertical scroll bar; a line element for each node in view; a node's expansion indicator and check box, then its text.</summary>
+		private void CreateDefaultChildElements(UIElement element)
+		{
+			Rectangle rect = element.Rect;
+			if (element is TreeUIElement)
+			{
+				List<UltraTreeNode> visible = this.GetVisibleNodes();
+				bool scroll = this.contentHeight > this.ClientSize.Height;
+				int width = Math.Max(0, rect.Width - (scroll ? ScrollBarWidth : 0));
+				element.ChildElements.Add(new NodeClientAreaUIElement(element) { Rect = new Rectangle(rect.X, rect.Y, width, rect.Height) });
+				if (scroll)
+					element.ChildElements.Add(new VerticalScrollbarUIElement(element) { Rect = new Rectangle(rect.X + width, rect.Y, rect.Width - width, rect.Height) });
+			}
+			else if (element is NodeClientAreaUIElement)
+			{
+				foreach (UltraTreeNode node in this.GetVisibleNodes())
+				{
+					Rectangle line = node.Bounds;
+					if (line.Bottom < rect.Top || line.Top > rect.Bottom)
+						continue;
+					element.ChildElements.Add(new TreeNodeUIElement(element, node) { Rect = new Rectangle(rect.X + line.X, line.Y, Math.Max(0, rect.Width - line.X), line.Height) });
+				}
+			}
+			else if (element is TreeNodeUIElement)
+			{
+				UltraTreeNode node = (UltraTreeNode)element.PrimaryContext;
+				Rectangle label = this.GetLabelBounds(node);
+				int imageWidth = this.GetNodeImage(node) != null ? NodeImageWidth : 0;
+				int preWidth = label.X - imageWidth - node.Bounds.X;
+				element.ChildElements.Add(new PreNodeAreaUIElement(element) { Rect = new Rectangle(rect.X, rect.Y, preWidth, rect.Height) });
+				element.ChildElements.Add(new NodeSelectableAreaUIElement(element, node) { Rect = new Rectangle(rect.X + preWidth, label.Y, imageWidth + label.Width, label.Height) });
+			}
+			else if (element is PreNodeAreaUIElement)
+			{
+				UltraTreeNode node = (UltraTreeNode)element.GetContext(typeof(UltraTreeNode), true);
+				if (!this.GetExpansionBounds(node).IsEmpty)
+					element.ChildElements.Add(new ExpansionIndicatorUIElement(element) { Rect = new Rectangle(rect.X + 3, rect.Y + (rect.Height - 9) / 2, 9, 9) });
+				if (this.ShowsCheck(node))
+					element.ChildElements.Add(new NodeCheckBoxUIElement(element) { Rect = new Rectangle(rect.X + NodeIndent, rect.Y + (rect.Height - 13) / 2, 13, 13) });
+			}
+			else if (element is NodeSelectableAreaUIElement)
+			{
+				UltraTreeNode node = ((NodeSelectableAreaUIElement)element).Node;
+				Image image = this.GetNodeImage(node);
+				int imageWidth = image != null ? NodeImageWidth : 0;
+				if (image != null)
+					element.ChildElements.Add(new ImageUIElement(element, image) { Rect = new Rectangle(rect.X, rect.Y + (rect.Height - 16) / 2, 16, 16) });
+				element.ChildElements.Add(new NodeTextUIElement(element) { Rect = new Rectangle(rect.X + imageWidth, rect.Y, Math.Max(0, rect.Width - imageWidth), rect.Height), Text = this.GetDisplayText(node) });
+			}
+		}
+
+		/// <summary>The tree's elements made again for its nodes, scroll position and size now.</summary>
+		private UIElement LaidOutElements()
+		{
+			UIElement root = this.RootElement;
+			root.DirtyChildElements(false);
+			root.VerifyChildElements();
+			return root;
+		}
+
+		/// <summary>Asks the draw filter whether it takes the phase of the element; true when it drew it (the tree then leaves that phase out).</summary>
+		private bool FilterDraws(DrawPhase phase, UIElement element, AppearanceData appearance)
+		{
+			IUIElementDrawFilter filter = this.DrawFilter;
+			if (filter == null)
+				return false;
+			UIElementDrawParams drawParams = new UIElementDrawParams { Graphics = this.paintGraphics, Element = element, ElementDrawingRect = element.Rect, Font = this.Font, AppearanceData = appearance, DrawPhase = phase };
+			return (filter.GetPhasesToFilter(ref drawParams) & phase) != 0 && filter.DrawElement(phase, ref drawParams);
+		}
+
+		private Graphics paintGraphics;
 
 		/// <summary>The area of the node's label (or of its editor's element) within its line.</summary>
 		internal Rectangle GetLabelBounds(UltraTreeNode node)
 		{
 			Rectangle line = node.Bounds;
-			Rectangle checkBox = GetCheckBoxBounds(node);
-			int textX = line.X + NodeIndent + (checkBox.IsEmpty ? 0 : checkBox.Width + 3);
+			Rectangle checkBox = this.GetCheckBoxBounds(node);
+			int textX = line.X + NodeIndent + (checkBox.IsEmpty ? 0 : checkBox.Width + 3) + (this.GetNodeImage(node) != null ? NodeImageWidth : 0);
 			int top = line.Y + this.GetNodeSpacingBefore(node);
 			int height = Math.Max(0, line.Height - this.GetNodeSpacingBefore(node) - this.GetNodeSpacingAfter(node));
 			Size editorSize = this.GetEditorElementSize(node);
@@ -836,11 +992,32 @@ namespace Infragistics.Win.UltraWinTree
 				return new Rectangle(textX, top, editorSize.Width, height);
 			int maxWidth = this.ResolveSetting(node, o => o.MaxLabelWidth, 0);
 			bool multiline = this.ResolveSetting(node, o => o.Multiline, DefaultableBoolean.Default) == DefaultableBoolean.True;
-			Size textSize = TextRenderer.MeasureText(this.GetDisplayText(node), this.Font, new Size(multiline && maxWidth > 0 ? maxWidth : int.MaxValue, 0), (multiline ? TextFormatFlags.WordBreak : TextFormatFlags.SingleLine) | TextFormatFlags.NoPrefix);
+			Size textSize = TextRenderer.MeasureText(multiline ? this.GetDisplayText(node) : OneLine(this.GetDisplayText(node)), this.Font, new Size(multiline && maxWidth > 0 ? maxWidth : int.MaxValue, 0), (multiline ? TextFormatFlags.WordBreak : TextFormatFlags.SingleLine) | TextFormatFlags.NoPrefix);
 			int width = textSize.Width + 4 + (this.ShowsEditorButton(node) ? 16 : 0);
 			if (maxWidth > 0)
 				width = Math.Min(width, maxWidth);
 			return new Rectangle(textX, top, Math.Max(0, Math.Min(width, this.ClientSize.Width - textX)), height);
+		}
+
+		private const int NodeImageWidth = 18;
+
+		/// <summary>The image shown before the node's text: its first left image (an image, or an index into the tree's ImageList), else the Image of its resolved expanded (while expanded) or node appearance.</summary>
+		internal Image GetNodeImage(UltraTreeNode node)
+		{
+			object image = node.LeftImages.Count > 0 ? node.LeftImages[0] : null;
+			if (image == null && node.Expanded)
+				image = this.ResolveSetting<object>(node, o => o.ExpandedNodeAppearance.Image, null);
+			if (image == null)
+				image = this.ResolveSetting<object>(node, o => o.NodeAppearance.Image, null);
+			if (image is int && this.ImageList != null && (int)image >= 0 && (int)image < this.ImageList.Images.Count)
+				return this.ImageList.Images[(int)image];
+			return image as Image;
+		}
+
+		/// <summary>A text with its line breaks as spaces, for a label drawn on one line.</summary>
+		private static string OneLine(string text)
+		{
+			return text.Replace("\r\n", " ").Replace('\r', ' ').Replace('\n', ' ');
 		}
 
 		/// <summary>A drop-down button is shown for list and date editors when ShowEditorButtons resolves to Always.</summary>
@@ -851,17 +1028,24 @@ namespace Infragistics.Win.UltraWinTree
 				&& this.ResolveSetting(node, o => o.ShowEditorButtons, ShowEditorButtons.Default) == ShowEditorButtons.Always;
 		}
 
-		/// <summary>The node's resolved appearance: its own, its level's, then the tree's node appearance (selected nodes take the selected appearance first).</summary>
+		/// <summary>The node's resolved appearance: its own, its level's, then the tree's node appearance (before it, the hot-tracking appearance for the node under the mouse where HotTracking resolves to True, the selected, active and expanded appearances of a node in that state).</summary>
 		internal void ResolveNodeAppearance(UltraTreeNode node, ref AppearanceData appearance, ref AppearancePropFlags requestedProps)
 		{
 			Override levelOverride = this.nodeLevelOverrides.Find(node.Level);
+			bool hot = node == this.hotNode && this.ResolveSetting(node, o => o.HotTracking, DefaultableBoolean.Default) == DefaultableBoolean.True;
 			foreach (Override o in new[] { node.HasOverride ? node.Override : null, levelOverride, this.treeOverride })
 			{
 				if (o == null)
 					continue;
+				if (hot)
+					this.MergeWatched(ref appearance, o.HotTrackingNodeAppearance, ref requestedProps);
 				if (node.Selected)
-					AppearanceData.Merge(ref appearance, o.SelectedNodeAppearance, ref requestedProps);
-				AppearanceData.Merge(ref appearance, o.NodeAppearance, ref requestedProps);
+					this.MergeWatched(ref appearance, o.SelectedNodeAppearance, ref requestedProps);
+				if (node == this.activeNode)
+					this.MergeWatched(ref appearance, o.ActiveNodeAppearance, ref requestedProps);
+				if (node.Expanded && node.HasNodes)
+					this.MergeWatched(ref appearance, o.ExpandedNodeAppearance, ref requestedProps);
+				this.MergeWatched(ref appearance, o.NodeAppearance, ref requestedProps);
 			}
 			if (node.Selected && (requestedProps & AppearancePropFlags.BackColor) != 0)
 			{
@@ -873,6 +1057,16 @@ namespace Infragistics.Win.UltraWinTree
 			if ((requestedProps & AppearancePropFlags.ForeColor) != 0 && appearance.ForeColor.IsEmpty)
 				appearance.ForeColor = this.ForeColor;
 			requestedProps &= ~(AppearancePropFlags.ForeColor | AppearancePropFlags.BorderColor);
+		}
+
+		private readonly HashSet<Appearance> watchedAppearances = new HashSet<Appearance>();
+
+		/// <summary>Merges the appearance into the resolved one; a later change of the appearance draws the tree again.</summary>
+		private void MergeWatched(ref AppearanceData data, Appearance appearance, ref AppearancePropFlags requestedProps)
+		{
+			if (this.watchedAppearances.Add(appearance))
+				appearance.Changed += (sender, e) => this.Invalidate();
+			AppearanceData.Merge(ref data, appearance, ref requestedProps);
 		}
 
 		internal UIElementBorderStyle ResolveBorderStyleNode(UltraTreeNode node)
@@ -1060,10 +1254,17 @@ namespace Infragistics.Win.UltraWinTree
 			return e.Cancel;
 		}
 
-		private static Rectangle GetCheckBoxBounds(UltraTreeNode node)
+		/// <summary>A node shows a check box (an option button for the OptionButton style) once a check state was set on it, or while its resolved NodeStyle is a check box or option button style.</summary>
+		private bool ShowsCheck(UltraTreeNode node)
+		{
+			NodeStyle style = this.ResolveSetting(node, o => o.NodeStyle, NodeStyle.Default);
+			return node.HasCheckedState || style == NodeStyle.CheckBox || style == NodeStyle.CheckBoxTriState || style == NodeStyle.OptionButton;
+		}
+
+		private Rectangle GetCheckBoxBounds(UltraTreeNode node)
 		{
 			Rectangle line = node.Bounds;
-			return node.HasCheckedState ? new Rectangle(line.X + NodeIndent, line.Y + (line.Height - 13) / 2, 13, 13) : Rectangle.Empty;
+			return this.ShowsCheck(node) ? new Rectangle(line.X + NodeIndent, line.Y + (line.Height - 13) / 2, 13, 13) : Rectangle.Empty;
 		}
 
 		/// <summary>The node's own setting, then its level's, then the tree's.</summary>
@@ -1080,71 +1281,135 @@ namespace Infragistics.Win.UltraWinTree
 		protected override void OnPaint(PaintEventArgs e)
 		{
 			base.OnPaint(e);
-			foreach (UltraTreeNode node in this.GetVisibleNodes())
+			this.paintGraphics = e.Graphics;
+			try
 			{
-				Rectangle line = node.Bounds;
-				if (line.Bottom < 0 || line.Top > this.ClientSize.Height)
-					continue;
-				Rectangle expansion = GetExpansionBounds(node);
-				if (!expansion.IsEmpty)
-				{
-					int middleX = expansion.X + expansion.Width / 2, middleY = expansion.Y + expansion.Height / 2;
-					e.Graphics.DrawRectangle(SystemPens.ControlDark, expansion);
-					e.Graphics.DrawLine(SystemPens.ControlText, expansion.Left + 2, middleY, expansion.Right - 2, middleY);
-					if (!node.Expanded)
-						e.Graphics.DrawLine(SystemPens.ControlText, middleX, expansion.Top + 2, middleX, expansion.Bottom - 2);
-				}
-				Rectangle checkBox = GetCheckBoxBounds(node);
-				if (!checkBox.IsEmpty)
-				{
-					if (node.CheckedState == CheckState.Indeterminate)
-						ControlPaint.DrawMixedCheckBox(e.Graphics, checkBox, ButtonState.Checked | ButtonState.Flat);
-					else
-						ControlPaint.DrawCheckBox(e.Graphics, checkBox, (node.CheckedState == CheckState.Checked ? ButtonState.Checked : ButtonState.Normal) | ButtonState.Flat);
-				}
-				Rectangle label = this.GetLabelBounds(node);
-				EmbeddableEditorBase editor = this.GetNodeEditor(node);
-				EmbeddableUIElementBase previous;
-				this.editorElements.TryGetValue(node, out previous);
-				EmbeddableUIElementBase element = editor != null ? editor.GetEmbeddableElement(this.RootElement, editor.DefaultOwner, node, false, false, true, false, previous) : null;
-				if (element != null)
-				{
-					// An editor with an element of its own draws the node (its border, foreground and child elements).
-					this.editorElements[node] = element;
-					element.Rect = label;
-					element.DrawElement(e.Graphics);
-					continue;
-				}
-				string text = this.GetDisplayText(node);
-				AppearanceData appearance = new AppearanceData();
-				AppearancePropFlags requested = AppearancePropFlags.BackColor | AppearancePropFlags.ForeColor | AppearancePropFlags.BorderColor;
-				this.ResolveNodeAppearance(node, ref appearance, ref requested);
-				if (!appearance.BackColor.IsEmpty)
-				{
-					using (SolidBrush brush = new SolidBrush(appearance.BackColor))
-						e.Graphics.FillRectangle(brush, label);
-				}
-				UIElementBorderStyle borderStyle = this.ResolveBorderStyleNode(node);
-				if (borderStyle != UIElementBorderStyle.Default && borderStyle != UIElementBorderStyle.None && label.Width > 0 && label.Height > 0)
-				{
-					using (Pen pen = new Pen(appearance.BorderColor.IsEmpty ? SystemColors.ControlDark : appearance.BorderColor))
-					{
-						if (borderStyle == UIElementBorderStyle.Dotted)
-							pen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot;
-						e.Graphics.DrawRectangle(pen, label.X, label.Y, label.Width - 1, label.Height - 1);
-					}
-				}
-				Rectangle textBounds = label;
-				if (this.ShowsEditorButton(node))
-				{
-					Rectangle button = new Rectangle(label.Right - 16, label.Y + 1, 16, Math.Max(0, label.Height - 2));
-					ControlPaint.DrawComboButton(e.Graphics, button, ButtonState.Flat);
-					textBounds.Width = Math.Max(0, textBounds.Width - 16);
-				}
-				bool multiline = this.ResolveSetting(node, o => o.Multiline, DefaultableBoolean.Default) == DefaultableBoolean.True;
-				TextRenderer.DrawText(e.Graphics, text, this.Font, textBounds, appearance.ForeColor.IsEmpty ? this.ForeColor : appearance.ForeColor,
-					TextFormatFlags.Left | TextFormatFlags.NoPrefix | TextFormatFlags.EndEllipsis | (multiline ? TextFormatFlags.WordBreak | TextFormatFlags.Top : TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine));
+				this.PaintElement(e.Graphics, this.LaidOutElements());
 			}
+			finally
+			{
+				this.paintGraphics = null;
+			}
+		}
+
+		/// <summary>Draws an element of the tree and its children (the draw filter may take over the phases it asks for).</summary>
+		private void PaintElement(Graphics graphics, UIElement element)
+		{
+			if (this.FilterDraws(DrawPhase.BeforeDrawElement, element, new AppearanceData()))
+				return;
+			if (element is ExpansionIndicatorUIElement)
+			{
+				UltraTreeNode node = (UltraTreeNode)element.GetContext(typeof(UltraTreeNode), true);
+				Rectangle expansion = element.Rect;
+				int middleX = expansion.X + expansion.Width / 2, middleY = expansion.Y + expansion.Height / 2;
+				graphics.DrawRectangle(SystemPens.ControlDark, expansion);
+				graphics.DrawLine(SystemPens.ControlText, expansion.Left + 2, middleY, expansion.Right - 2, middleY);
+				if (!node.Expanded)
+					graphics.DrawLine(SystemPens.ControlText, middleX, expansion.Top + 2, middleX, expansion.Bottom - 2);
+			}
+			else if (element is NodeCheckBoxUIElement)
+			{
+				UltraTreeNode node = (UltraTreeNode)element.GetContext(typeof(UltraTreeNode), true);
+				if (this.ResolveSetting(node, o => o.NodeStyle, NodeStyle.Default) == NodeStyle.OptionButton)
+					ControlPaint.DrawRadioButton(graphics, element.Rect, (node.CheckedState == CheckState.Checked ? ButtonState.Checked : ButtonState.Normal) | ButtonState.Flat);
+				else if (node.CheckedState == CheckState.Indeterminate)
+					ControlPaint.DrawMixedCheckBox(graphics, element.Rect, ButtonState.Checked | ButtonState.Flat);
+				else
+					ControlPaint.DrawCheckBox(graphics, element.Rect, (node.CheckedState == CheckState.Checked ? ButtonState.Checked : ButtonState.Normal) | ButtonState.Flat);
+			}
+			else if (element is NodeTextUIElement)
+			{
+				this.PaintNodeText(graphics, (NodeTextUIElement)element);
+			}
+			else if (element is ImageUIElement && !this.FilterDraws(DrawPhase.BeforeDrawImage, element, new AppearanceData()))
+			{
+				graphics.DrawImage(((ImageUIElement)element).Image, element.Rect);
+			}
+			else if (element is VerticalScrollbarUIElement)
+			{
+				Rectangle bar = element.Rect;
+				graphics.FillRectangle(SystemBrushes.ScrollBar, bar);
+				ControlPaint.DrawBorder(graphics, this.GetScrollThumb(bar), SystemColors.ControlDark, ButtonBorderStyle.Solid);
+				Rectangle thumb = this.GetScrollThumb(bar);
+				thumb.Inflate(-1, -1);
+				graphics.FillRectangle(SystemBrushes.ControlDark, thumb);
+			}
+			foreach (UIElement child in element.ChildElements)
+				this.PaintElement(graphics, child);
+			NodeSelectableAreaUIElement area = element as NodeSelectableAreaUIElement;
+			if (area != null && area.Node == this.activeNode && this.Focused && area.Rect.Width > 0 && !this.FilterDraws(DrawPhase.BeforeDrawFocus, element, new AppearanceData()))
+			{
+				ControlPaint.DrawFocusRectangle(graphics, area.Rect);
+				this.FilterDraws(DrawPhase.AfterDrawFocus, element, new AppearanceData());
+			}
+			this.FilterDraws(DrawPhase.AfterDrawElement, element, new AppearanceData());
+		}
+
+		/// <summary>The thumb of the vertical scroll bar: its length the part of the nodes in view, its place the scroll position.</summary>
+		private Rectangle GetScrollThumb(Rectangle bar)
+		{
+			int total = Math.Max(1, this.contentHeight);
+			int length = Math.Max(12, bar.Height * this.ClientSize.Height / total);
+			int range = Math.Max(1, total - this.ClientSize.Height);
+			int top = bar.Y + (bar.Height - length) * Math.Min(this.scrollOffset, range) / range;
+			return new Rectangle(bar.X, top, bar.Width, length);
+		}
+
+		/// <summary>A node's label: its editor's element where the editor draws one, else its back colour, border and text in its resolved appearance.</summary>
+		private void PaintNodeText(Graphics graphics, NodeTextUIElement element)
+		{
+			UltraTreeNode node = (UltraTreeNode)element.GetContext(typeof(UltraTreeNode), true);
+			Rectangle label = element.Rect;
+			EmbeddableEditorBase editor = this.GetNodeEditor(node);
+			EmbeddableUIElementBase previous;
+			this.editorElements.TryGetValue(node, out previous);
+			EmbeddableUIElementBase editorElement = editor != null ? editor.GetEmbeddableElement(this.RootElement, editor.DefaultOwner, node, false, false, true, false, previous) : null;
+			if (editorElement != null)
+			{
+				// An editor with an element of its own draws the node (its border, foreground and child elements).
+				this.editorElements[node] = editorElement;
+				editorElement.Rect = label;
+				editorElement.DrawElement(graphics);
+				return;
+			}
+			AppearanceData appearance = new AppearanceData();
+			AppearancePropFlags requested = AppearancePropFlags.BackColor | AppearancePropFlags.ForeColor | AppearancePropFlags.BorderColor;
+			this.ResolveNodeAppearance(node, ref appearance, ref requested);
+			if (!appearance.BackColor.IsEmpty && !this.FilterDraws(DrawPhase.BeforeDrawBackColor, element, appearance))
+			{
+				using (SolidBrush brush = new SolidBrush(appearance.BackColor))
+					graphics.FillRectangle(brush, label);
+			}
+			UIElementBorderStyle borderStyle = this.ResolveBorderStyleNode(node);
+			if (borderStyle != UIElementBorderStyle.Default && borderStyle != UIElementBorderStyle.None && label.Width > 0 && label.Height > 0)
+			{
+				using (Pen pen = new Pen(appearance.BorderColor.IsEmpty ? SystemColors.ControlDark : appearance.BorderColor))
+				{
+					if (borderStyle == UIElementBorderStyle.Dotted)
+						pen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot;
+					graphics.DrawRectangle(pen, label.X, label.Y, label.Width - 1, label.Height - 1);
+				}
+			}
+			Rectangle textBounds = label;
+			if (this.ShowsEditorButton(node))
+			{
+				Rectangle button = new Rectangle(label.Right - 16, label.Y + 1, 16, Math.Max(0, label.Height - 2));
+				ControlPaint.DrawComboButton(graphics, button, ButtonState.Flat);
+				textBounds.Width = Math.Max(0, textBounds.Width - 16);
+			}
+			if (this.FilterDraws(DrawPhase.BeforeDrawForeground, element, appearance))
+				return;
+			bool multiline = this.ResolveSetting(node, o => o.Multiline, DefaultableBoolean.Default) == DefaultableBoolean.True;
+			TextRenderer.DrawText(graphics, multiline ? element.Text : OneLine(element.Text), this.Font, textBounds, appearance.ForeColor.IsEmpty ? this.ForeColor : appearance.ForeColor,
+				TextFormatFlags.Left | TextFormatFlags.NoPrefix | TextFormatFlags.EndEllipsis | (multiline ? TextFormatFlags.WordBreak | TextFormatFlags.Top : TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine));
+		}
+
+		/// <summary>The element under the point and the node it belongs to (null where none).</summary>
+		private UIElement ElementAt(Point point, out UltraTreeNode node)
+		{
+			UIElement element = this.LaidOutElements().ElementFromPoint(point);
+			node = element != null ? element.GetContext(typeof(UltraTreeNode), true) as UltraTreeNode : null;
+			return element;
 		}
 
 		/// <summary>A left press on an expansion box toggles the node's expansion, on a check box toggles its check; elsewhere on a node it selects it (unless its selection type is None), makes it active and may start a drag.</summary>
@@ -1152,22 +1417,52 @@ namespace Infragistics.Win.UltraWinTree
 		{
 			this.Focus();
 			this.dragNode = null;
+			this.thumbDrag = -1;
+			UltraTreeNode elementNode;
+			UIElement element = this.ElementAt(e.Location, out elementNode);
+			if (element is VerticalScrollbarUIElement && e.Button == MouseButtons.Left)
+			{
+				// A press on the thumb drags it; above or below it scrolls by a page.
+				Rectangle thumb = this.GetScrollThumb(element.Rect);
+				if (thumb.Contains(e.Location))
+					this.thumbDrag = e.Y - thumb.Y;
+				else
+					this.scrollOffset += (e.Y < thumb.Y ? -1 : 1) * Math.Max(this.NodeHeight, this.ClientSize.Height - this.NodeHeight);
+				this.Invalidate();
+				base.OnMouseDown(e);
+				return;
+			}
 			UltraTreeNode node = this.GetNodeFromPoint(e.X, e.Y);
 			if (node != null && e.Button == MouseButtons.Left)
 			{
-				if (GetExpansionBounds(node).Contains(e.Location))
+				if (element is ExpansionIndicatorUIElement && elementNode == node)
 				{
 					node.Expanded = !node.Expanded;
 					this.Invalidate();
 				}
-				else if (GetCheckBoxBounds(node).Contains(e.Location))
+				else if (element is NodeCheckBoxUIElement && elementNode == node)
 				{
-					node.CheckedState = node.CheckedState == CheckState.Checked ? CheckState.Unchecked : CheckState.Checked;
+					NodeStyle style = this.ResolveSetting(node, o => o.NodeStyle, NodeStyle.Default);
+					if (style == NodeStyle.OptionButton)
+					{
+						// An option button is checked and its option-button siblings cleared.
+						foreach (UltraTreeNode sibling in node.ParentNodesCollection)
+							if (sibling != node && sibling.CheckedState != CheckState.Unchecked && this.ResolveSetting(sibling, o => o.NodeStyle, NodeStyle.Default) == NodeStyle.OptionButton)
+								sibling.CheckedState = CheckState.Unchecked;
+						node.CheckedState = CheckState.Checked;
+					}
+					else
+					{
+						// Three-state boxes go on to indeterminate after checked.
+						node.CheckedState = style != NodeStyle.CheckBoxTriState ? (node.CheckedState == CheckState.Checked ? CheckState.Unchecked : CheckState.Checked)
+							: node.CheckedState == CheckState.Unchecked ? CheckState.Checked : node.CheckedState == CheckState.Checked ? CheckState.Indeterminate : CheckState.Unchecked;
+					}
+					this.Invalidate();
 				}
 				else
 				{
 					// A click on the label of the node that is already active edits the label.
-					if (node == this.activeNode && e.Clicks == 1 && this.GetLabelBounds(node).Contains(e.Location) && this.BeginLabelEdit(node))
+					if (node == this.activeNode && e.Clicks == 1 && element is NodeTextUIElement && elementNode == node && this.BeginLabelEdit(node))
 					{
 						base.OnMouseDown(e);
 						return;
@@ -1187,6 +1482,22 @@ namespace Infragistics.Win.UltraWinTree
 		protected override void OnMouseMove(MouseEventArgs e)
 		{
 			base.OnMouseMove(e);
+			UltraTreeNode hover = this.GetNodeFromPoint(e.X, e.Y);
+			if (hover != this.hotNode)
+			{
+				this.hotNode = hover;
+				this.Invalidate();
+			}
+			if (this.thumbDrag >= 0 && e.Button == MouseButtons.Left)
+			{
+				// The thumb follows the pointer; the nodes scroll in proportion.
+				int range = Math.Max(0, this.contentHeight - this.ClientSize.Height);
+				Rectangle thumb = this.GetScrollThumb(this.ClientRectangle);
+				int track = Math.Max(1, this.ClientSize.Height - thumb.Height);
+				this.scrollOffset = Math.Max(0, Math.Min(range, (e.Y - this.thumbDrag) * range / track));
+				this.Invalidate();
+				return;
+			}
 			if (this.dragNode == null || e.Button != MouseButtons.Left)
 				return;
 			Size dragSize = SystemInformation.DragSize;
@@ -1201,6 +1512,7 @@ namespace Infragistics.Win.UltraWinTree
 		protected override void OnMouseUp(MouseEventArgs e)
 		{
 			this.dragNode = null;
+			this.thumbDrag = -1;
 			base.OnMouseUp(e);
 		}
 
@@ -1208,8 +1520,10 @@ namespace Infragistics.Win.UltraWinTree
 		protected override void OnMouseDoubleClick(MouseEventArgs e)
 		{
 			base.OnMouseDoubleClick(e);
-			UltraTreeNode node = this.GetNodeFromPoint(e.X, e.Y);
-			if (node == null || this.GetExpansionBounds(node).IsEmpty || e.Button != MouseButtons.Left || GetExpansionBounds(node).Contains(e.Location) || GetCheckBoxBounds(node).Contains(e.Location))
+			UltraTreeNode elementNode;
+			UIElement element = this.ElementAt(e.Location, out elementNode);
+			UltraTreeNode node = element is VerticalScrollbarUIElement ? null : this.GetNodeFromPoint(e.X, e.Y);
+			if (node == null || this.GetExpansionBounds(node).IsEmpty || e.Button != MouseButtons.Left || element is ExpansionIndicatorUIElement || element is NodeCheckBoxUIElement)
 				return;
 			if (this.ResolveSetting(node, o => o.NodeDoubleClickAction, NodeDoubleClickAction.Default) != NodeDoubleClickAction.None)
 			{
@@ -1223,6 +1537,29 @@ namespace Infragistics.Win.UltraWinTree
 			base.OnMouseWheel(e);
 			this.scrollOffset -= Math.Sign(e.Delta) * 3 * this.NodeHeight;
 			this.GetVisibleNodes();
+			this.Invalidate();
+		}
+
+		/// <summary>The node under the mouse (drawn in its hot-tracking appearance).</summary>
+		private UltraTreeNode hotNode;
+
+		protected override void OnMouseLeave(EventArgs e)
+		{
+			base.OnMouseLeave(e);
+			this.hotNode = null;
+			this.Invalidate();
+		}
+
+		/// <summary>The focus rectangle of the active node shows only while the tree has the focus.</summary>
+		protected override void OnGotFocus(EventArgs e)
+		{
+			base.OnGotFocus(e);
+			this.Invalidate();
+		}
+
+		protected override void OnLostFocus(EventArgs e)
+		{
+			base.OnLostFocus(e);
 			this.Invalidate();
 		}
 

@@ -11,9 +11,10 @@ namespace Infragistics.Documents.Reports.Report
 {
 	/// <summary>
 	/// Lays a report out on PDF pages with PDFsharp: the content of each band flows down the pages as horizontal strips
-	/// (tree nodes indented, table rows, whole grids), a grid or kept-solid table stays on one page, and a repeating band
-	/// header starts each page. Grid columns and rows take their fixed sizes, the others share what is left; text is
-	/// written with its style and alignment, clipped to its cell.
+	/// (tree nodes indented, table rows, grid rows between which no cell spans), a kept-solid table stays on one page, a
+	/// repeating band header starts each page and content stops above the page number. Grid columns and rows take their
+	/// fixed sizes, the others share what is left; text is written with its style and alignment, wrapped to its cell's
+	/// width and clipped to it.
 	/// </summary>
 	internal static class ReportPdfWriter
 	{
@@ -28,6 +29,10 @@ namespace Infragistics.Documents.Reports.Report
 		}
 
 		private const float DefaultFontSize = 8.25f;
+
+		/// <summary>The number of the page being drawn, for the page numbers in texts.</summary>
+		[ThreadStatic]
+		private static int currentPageNumber;
 
 		public static void Write(Report report, Stream stream)
 		{
@@ -83,6 +88,8 @@ namespace Infragistics.Documents.Reports.Report
 					areaBottom = Math.Max(areaBottom, area.Height);
 			}
 			float left = margins.Left, top = margins.Top + areaTop, bottom = pageHeight - margins.Bottom - areaBottom;
+			if (section.PageNumbering != null)
+				bottom = Math.Min(bottom, pageHeight - margins.Bottom - 20 + section.PageNumbering.OffsetY);
 			float width = Math.Max(1, pageWidth - margins.Left - margins.Right);
 			List<Strip> header = new List<Strip>(), body = new List<Strip>();
 			foreach (ReportElement item in section.Items)
@@ -103,12 +110,19 @@ namespace Infragistics.Documents.Reports.Report
 				headerHeight += strip.Height;
 			XGraphics g = null;
 			float y = 0;
+			int pageNumber = 0;
+			// A page ends with the decorations that lie in front of its content.
+			Action<XGraphics> endPage = page =>
+			{
+				DrawPageDecorations(page, section, pageNumber, pageWidth, pageHeight, measure, true);
+				page.Dispose();
+			};
 			foreach (Strip strip in body)
 			{
 				if (strip.OwnPage != null)
 				{
 					if (g != null)
-						g.Dispose();
+						endPage(g);
 					PdfPage own = document.AddPage();
 					own.Width = XUnit.FromPoint(strip.OwnPage.Width);
 					own.Height = XUnit.FromPoint(strip.OwnPage.Height);
@@ -120,21 +134,22 @@ namespace Infragistics.Documents.Reports.Report
 				if (strip.NewPage)
 				{
 					if (g != null)
-						g.Dispose();
+						endPage(g);
 					g = null;
 					continue;
 				}
 				if (g == null || (y + strip.Height > bottom && y > top + headerHeight))
 				{
 					if (g != null)
-						g.Dispose();
+						endPage(g);
 					PdfPage page = document.AddPage();
 					pages.Add(new KeyValuePair<PdfPage, Section.SectionElement>(page, section));
 					page.Width = XUnit.FromPoint(pageWidth);
 					page.Height = XUnit.FromPoint(pageHeight);
 					g = XGraphics.FromPdfPage(page);
 					y = top;
-					DrawPageDecorations(g, section, document.PageCount, pageWidth, pageHeight, measure);
+					pageNumber = currentPageNumber = document.PageCount;
+					DrawPageDecorations(g, section, pageNumber, pageWidth, pageHeight, measure, false);
 					foreach (Strip headerStrip in header)
 					{
 						headerStrip.Draw(g, y);
@@ -145,13 +160,15 @@ namespace Infragistics.Documents.Reports.Report
 				y += strip.Height;
 			}
 			if (g != null)
-				g.Dispose();
+				endPage(g);
 		}
 
+		/// <summary>A fixed width, a relative width as its percent of the space available, else all of it.</summary>
 		private static float Fixed(Width width, float available)
 		{
 			FixedWidth fixedWidth = width as FixedWidth;
-			return fixedWidth != null ? fixedWidth.Value : available;
+			RelativeWidth relativeWidth = width as RelativeWidth;
+			return fixedWidth != null ? fixedWidth.Value : relativeWidth != null ? available * relativeWidth.Value / 100 : available;
 		}
 
 		private static float? Fixed(Height height)
@@ -202,6 +219,8 @@ namespace Infragistics.Documents.Reports.Report
 					AddNodeStrips(tree.RootElement, x, width, strips, measure);
 				else if (table != null)
 					AddTableStrips(table, x, width, strips, measure);
+				else if (item is Grid.GridElement)
+					AddGridStrips((Grid.GridElement)item, x, width, strips, measure);
 				else
 				{
 					ReportElement element = item;
@@ -220,7 +239,7 @@ namespace Infragistics.Documents.Reports.Report
 			float inner = Math.Max(1, textWidth - text.Paddings.Left - text.Paddings.Right);
 			float textX = x + text.Margins.Left;
 			XFont font = GetFont(text.Style, text.Content);
-			List<string> lines = WrapLines(text.Content, font, inner, measure);
+			List<string> lines = WrapLines(text.Content, font, inner - 2, measure);
 			float lineHeight = (float)font.GetHeight() + text.Interval;
 			AddSpace(strips, text.Margins.Top);
 			if (text.Paddings.Top > 0)
@@ -324,12 +343,12 @@ namespace Infragistics.Documents.Reports.Report
 				CollectListing(item, index, lines);
 		}
 
-		/// <summary>Page borders, headers, footers, stationery, decorations and the page number of a new page.</summary>
-		private static void DrawPageDecorations(XGraphics g, Section.SectionElement section, int pageNumber, float pageWidth, float pageHeight, XGraphics measure)
+		/// <summary>Page borders, headers, footers, stationery and rear decorations of a new page; or (front) the decorations not at the rear, over its content.</summary>
+		private static void DrawPageDecorations(XGraphics g, Section.SectionElement section, int pageNumber, float pageWidth, float pageHeight, XGraphics measure, bool front)
 		{
 			Margins margins = section.PageMargins;
 			XRect inside = new XRect(margins.Left, margins.Top, pageWidth - margins.Left - margins.Right, pageHeight - margins.Top - margins.Bottom);
-			if (section.PageBorders != null && section.PageBorders.All != null)
+			if (!front && section.PageBorders != null && section.PageBorders.All != null)
 				g.DrawRectangle(ToXPen(section.PageBorders.All.Pen), inside);
 			foreach (PageArea area in section.PageAreas)
 			{
@@ -337,6 +356,8 @@ namespace Infragistics.Documents.Reports.Report
 					: area.Kind == PageAreaKind.Footer ? new XRect(inside.X, inside.Bottom - area.Height, inside.Width, area.Height)
 					: inside;
 				if (area.Kind == PageAreaKind.Decoration && area.Ranges.Count > 0 && !area.Ranges.Exists(r => pageNumber >= r[0] && pageNumber <= r[1]))
+					continue;
+				if ((area.Kind == PageAreaKind.Decoration && !area.Rear) != front)
 					continue;
 				DrawElement(g, area.Site, rect, null, measure);
 			}
@@ -374,7 +395,7 @@ namespace Infragistics.Documents.Reports.Report
 		private static float MeasureWrapped(Text.TextElement text, float width, XGraphics measure)
 		{
 			XFont font = GetFont(text.Style, text.Content);
-			return (float)(font.GetHeight() * WrapLines(text.Content, font, width, measure).Count) + 2;
+			return (float)(font.GetHeight() * WrapLines(text.Content, font, width - 2, measure).Count) + 2;
 		}
 
 		private static void DrawBackground(XGraphics g, ReportElement element, XRect rect)
@@ -536,6 +557,42 @@ namespace Infragistics.Documents.Reports.Report
 			}
 		}
 
+		/// <summary>A grid is one strip a band of rows, a band ending where no cell spans on into the next row.</summary>
+		private static void AddGridStrips(Grid.GridElement grid, float x, float width, List<Strip> strips, XGraphics measure)
+		{
+			float[] columns, rows;
+			List<KeyValuePair<Grid.GridCellElement, XRect>> cells = LayoutGrid(grid, width, measure, out columns, out rows);
+			float gridWidth = 0, bandTop = 0;
+			foreach (float column in columns)
+				gridWidth += column;
+			AddSpace(strips, grid.Margins.Top);
+			for (int r = 0; r < rows.Length; )
+			{
+				float bandBottom = bandTop + rows[r++];
+				foreach (KeyValuePair<Grid.GridCellElement, XRect> cell in cells)
+					while (r < rows.Length && cell.Value.Y < bandBottom - 0.01 && cell.Value.Bottom > bandBottom + 0.01)
+						bandBottom += rows[r++];
+				float offset = bandTop, height = bandBottom - bandTop;
+				List<KeyValuePair<Grid.GridCellElement, XRect>> band = cells.FindAll(c => c.Value.Y >= offset - 0.01 && c.Value.Y < offset + height - 0.01);
+				strips.Add(new Strip
+				{
+					Height = height,
+					Draw = (g, y) =>
+					{
+						DrawBox(g, grid, new XRect(x, y, gridWidth, height));
+						foreach (KeyValuePair<Grid.GridCellElement, XRect> cell in band)
+						{
+							XRect cellRect = new XRect(x + cell.Value.X, y + cell.Value.Y - offset, cell.Value.Width, cell.Value.Height);
+							DrawBox(g, cell.Key, cellRect);
+							DrawContent(g, cell.Key.Items, cellRect, cell.Key.Alignment, measure);
+						}
+					}
+				});
+				bandTop = bandBottom;
+			}
+			AddSpace(strips, grid.Margins.Bottom);
+		}
+
 		private static float[] CellWidths(ReportElement row, float width)
 		{
 			float[] widths = new float[row.Items.Count];
@@ -603,10 +660,7 @@ namespace Infragistics.Documents.Reports.Report
 				return fixedHeight.Value;
 			Text.TextElement text = item as Text.TextElement;
 			if (text != null)
-			{
-				XFont font = GetFont(text.Style, text.Content);
-				return (float)(font.GetHeight() * text.Content.Split('\n').Length) + 2;
-			}
+				return MeasureWrapped(text, width, measure);
 			Grid.GridElement grid = item as Grid.GridElement;
 			if (grid != null)
 			{
@@ -713,6 +767,21 @@ namespace Infragistics.Documents.Reports.Report
 					rows[r] = Math.Max(rows[r], Fixed(cell.Key.Height) ?? MeasureContent(cell.Key.Items, cellWidth, measure));
 				}
 			}
+			// A cell spanning rows that don't hold its content makes the last of them (not of fixed height) higher.
+			foreach (KeyValuePair<Grid.GridCellElement, int[]> cell in placed)
+			{
+				int first = cell.Value[0], last = first + cell.Value[2] - 1;
+				while (last > first && Fixed(gridRows[last].Height) != null)
+					last--;
+				if (cell.Value[2] == 1 || Fixed(gridRows[last].Height) != null)
+					continue;
+				float cellWidth = 0, have = 0;
+				for (int cc = cell.Value[1]; cc < cell.Value[1] + cell.Value[3]; cc++)
+					cellWidth += columns[cc];
+				for (int rr = first; rr < first + cell.Value[2]; rr++)
+					have += rows[rr];
+				rows[last] += Math.Max(0, (Fixed(cell.Key.Height) ?? MeasureContent(cell.Key.Items, cellWidth, measure)) - have);
+			}
 			List<KeyValuePair<Grid.GridCellElement, XRect>> result = new List<KeyValuePair<Grid.GridCellElement, XRect>>();
 			foreach (KeyValuePair<Grid.GridCellElement, int[]> cell in placed)
 			{
@@ -805,15 +874,12 @@ namespace Infragistics.Documents.Reports.Report
 						XGraphicsState state = g.Save();
 						XPoint at = new XPoint(inner.X + siteText.X, inner.Y + siteText.Y);
 						g.RotateAtTransform(-siteText.Rotation, at);
+						// The text's box (background, borders) holds its wrapped lines inside its paddings.
+						Paddings paddings = siteText.Paddings;
 						float textWidth = Fixed(siteText.Width, (float)inner.Width);
-						if (siteText.Content.IndexOf('\n') < 0 && siteText.Width is FixedWidth)
-						{
-							XFont font = GetFont(siteText.Style, siteText.Content);
-							Text.TextElement wrapped = new Text.TextElement(string.Join("\n", WrapLines(siteText.Content, font, textWidth, measure))) { Style = siteText.Style, Alignment = siteText.RawAlignment };
-							DrawText(g, wrapped, new XRect(at.X, at.Y, textWidth, Fixed(siteText.Height) ?? MeasureWrapped(siteText, textWidth, measure)), null);
-						}
-						else
-							DrawText(g, siteText, new XRect(at.X, at.Y, textWidth, Fixed(siteText.Height) ?? (float)inner.Height), null);
+						float textHeight = Fixed(siteText.Height) ?? MeasureWrapped(siteText, textWidth - paddings.Left - paddings.Right, measure) + paddings.Top + paddings.Bottom;
+						DrawBox(g, siteText, new XRect(at.X, at.Y, textWidth, textHeight));
+						DrawText(g, siteText, new XRect(at.X + paddings.Left, at.Y + paddings.Top, Math.Max(0, textWidth - paddings.Left - paddings.Right), Math.Max(0, textHeight - paddings.Top - paddings.Bottom)), null);
 						g.Restore(state);
 					}
 					else if (siteImage != null && siteImage.Image.Native != null && site.ImagePositions.ContainsKey(siteImage))
@@ -913,19 +979,22 @@ namespace Infragistics.Documents.Reports.Report
 				new XPdfFontOptions(ansi ? PdfFontEncoding.WinAnsi : PdfFontEncoding.Unicode));
 		}
 
+		/// <summary>Writes the text wrapped to the rectangle less a point each side, aligned in it, clipped to it.</summary>
 		private static void DrawText(XGraphics g, Text.TextElement text, XRect rect, ContentAlignment cellAlignment)
 		{
 			string content = text.Content;
+			for (int i = text.PageNumberPositions.Count - 1; i >= 0; i--)
+				content = content.Remove(text.PageNumberPositions[i], 1).Insert(text.PageNumberPositions[i], currentPageNumber.ToString());
 			if (content.Trim().Length == 0 || rect.Width <= 0 || rect.Height <= 0)
 				return;
 			XFont font = GetFont(text.Style, content);
 			XBrush brush = text.Style != null && text.Style.Brush != null ? ToXBrush(text.Style.Brush, rect) : XBrushes.Black;
 			Alignment horizontal = text.RawAlignment != null ? text.RawAlignment.Horizontal : cellAlignment != null ? cellAlignment.Horizontal : Alignment.Left;
 			Alignment vertical = text.RawAlignment != null ? text.RawAlignment.Vertical : cellAlignment != null ? cellAlignment.Vertical : Alignment.Top;
-			string[] lines = content.Replace("\r", string.Empty).Split('\n');
-			double lineHeight = font.GetHeight();
-			double blockHeight = lineHeight * lines.Length;
 			XRect inner = new XRect(rect.X + 1, rect.Y, Math.Max(0, rect.Width - 2), rect.Height);
+			List<string> lines = WrapLines(content, font, inner.Width, g);
+			double lineHeight = font.GetHeight();
+			double blockHeight = lineHeight * lines.Count;
 			double y = vertical == Alignment.Middle ? inner.Y + (inner.Height - blockHeight) / 2 : vertical == Alignment.Bottom ? inner.Bottom - blockHeight : inner.Y + 1;
 			XStringFormat format = new XStringFormat();
 			format.Alignment = horizontal == Alignment.Center ? XStringAlignment.Center : horizontal == Alignment.Right ? XStringAlignment.Far : XStringAlignment.Near;

@@ -156,6 +156,9 @@ namespace Infragistics.Win.UltraWinGrid.ExcelExport
 				if (column.ValueList != null && value != null)
 					value = column.GetCellText(row, value);
 				worksheetRow.SetCellValue(columnIndex, value);
+				string format;
+				if (this.excelFormats.TryGetValue(column, out format) && format != null)
+					((WorksheetCellFormat)worksheetRow.Cells[columnIndex].CellFormat).FormatString = format;
 				this.mappingManager.MapWorksheetCell(column, row, new WorksheetCellInfo(this.worksheet, this.currentRowIndex, columnIndex));
 				this.AddValidation(column, columnIndex);
 			}

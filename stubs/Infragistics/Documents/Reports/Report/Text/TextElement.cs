@@ -103,9 +103,13 @@ namespace Infragistics.Documents.Reports.Report.Text
 			this.content.Append('\n');
 		}
 
-		/// <summary>The page number; the stand-in writes "#".</summary>
+		/// <summary>Where the content holds page numbers: each is a "#" that the PDF writer writes as the number of the page.</summary>
+		internal System.Collections.Generic.List<int> PageNumberPositions { get; } = new System.Collections.Generic.List<int>();
+
+		/// <summary>The page number ("#" in the content, see PageNumberPositions).</summary>
 		public void AddPageNumber()
 		{
+			this.PageNumberPositions.Add(this.content.Length);
 			this.content.Append('#');
 		}
 

@@ -1,0 +1,23 @@
+Imports Scrolling
+Imports Xunit
+
+' The form reads NWind's Customers and Orders (048's NWCustomer and NWOrder) from the data file
+' that App.config's NWindDataFile names: Mono has no OleDb.
+Public Class Form1Tests
+
+    <Fact>
+    Public Sub RetrieveData_ShowsTheCustomersWithTheirOrders_AndScrollToLastRowActivatesTheLastOrder()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            form.RetrieveData.PerformClick()
+            Assert.Equal(20, form.UltraGrid1.Rows.Count)
+            Assert.Equal("Berlin,  12209", form.UltraGrid1.Rows(0).Cells("CSZ").Value)
+            form.ScrollToLastRow.PerformClick()
+            Assert.Equal(10259, form.UltraGrid1.ActiveRow.Cells("OrderID").Value)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+End Class
