@@ -151,6 +151,19 @@ namespace AppointmentDialog2007CS.Tests
         }
 
         [Fact]
+        public void DownArrowInTheStartTime_PicksTheNextTime_AndMovesTheEnd()
+        {
+            AppointmentDialog2007 dialog = this.Open();
+            UltraComboEditor start = Find<UltraComboEditor>(dialog, "cboStartTime");
+            string format = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortTimePattern.Replace("ss", "");
+
+            typeof(Control).GetMethod("OnKeyDown", Instance).Invoke(start, new object[] { new KeyEventArgs(Keys.Down) });
+
+            Assert.Equal(DateTime.Today.AddHours(9.5).ToString(format), start.Text);
+            Assert.Equal(DateTime.Today.AddHours(10).ToString(format), Find<UltraComboEditor>(dialog, "cboEndTime").Text);
+        }
+
+        [Fact]
         public void SchedulingView_ListsTheCalendarsAppointments()
         {
             AppointmentDialog2007 dialog = this.Open();

@@ -94,6 +94,34 @@ Public Class MainFormTests
             End Sub)
     End Sub
 
+    ''' <summary>The bounds the grid shows an item (row or cell) at.</summary>
+    Private Shared Function Bounds(grid As UltraGrid, method As String, item As Object) As Rectangle
+        Return DirectCast(GetType(UltraGrid).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {item}), Rectangle)
+    End Function
+
+    <Fact>
+    Public Sub GridsSizeRowsAndColumnsAsTheFormsAsk()
+        ' Rows at the DefaultRowHeight set; rows sized to content as high as the address control.
+        ShowDialogOf(Of EditingControlForm)("btnEditingControl",
+            Sub(f)
+                Dim grid = Find(Of UltraGrid)(f, "ultraGrid1")
+                Assert.Equal(Find(Of DateTimeUC)(f, "DateTimeUC1").Height, Bounds(grid, "GetRowRect", grid.Rows(0)).Height)
+            End Sub)
+        ShowDialogOf(Of SameRenderAndEditForm)("btnSameEditAndRender",
+            Sub(f)
+                Dim grid = Find(Of UltraGrid)(f, "ultraGrid1")
+                Dim editor = DirectCast(grid.DisplayLayout.Bands(0).Columns("Address").EditorComponent, UltraControlContainerEditor)
+                Assert.Equal(editor.RenderingControl.Height, Bounds(grid, "GetRowRect", grid.Rows(0)).Height)
+            End Sub)
+        ' PerformAutoResizeColumns fits the Name column to its widest name; Grades gets the rest.
+        ShowDialogOf(Of DifferentEditAndRenderForm)("btnDiffEditAndRender",
+            Sub(f)
+                Dim grid = Find(Of UltraGrid)(f, "ultraGrid1")
+                Dim name = Bounds(grid, "GetCellRect", grid.Rows(3).Cells("Name")).Width
+                Assert.InRange(name, TextRenderer.MeasureText("Jessica", grid.Font).Width, grid.ClientSize.Width \ 3)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub TreeButton_ShowsTheTreeWithTheNumberControlInStock()
         ShowDialogOf(Of UltraTreeRenderingControlHost)("btnUltraTree",

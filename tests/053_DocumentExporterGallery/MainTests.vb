@@ -121,6 +121,46 @@ Public Class MainTests
     Public Sub Flow()
         AssertWrites("Flow_Click", Res.Flow_ByColumns, Res.Flow_ByRows)
     End Sub
+    ''' <summary>Where each text starts across the page (x of the text position), in the order written.</summary>
+    Private Shared Function TextStarts(ByVal file As String) As List(Of KeyValuePair(Of String, Double))
+        Dim result As New List(Of KeyValuePair(Of String, Double))
+        Using document As PdfDocument = PdfReader.Open(file, PdfDocumentOpenMode.Import)
+            For Each page As PdfPage In document.Pages
+                Dim x As Double = 0
+                For Each op As COperator In ContentReader.ReadContent(page).OfType(Of COperator)()
+                    Dim number = Function(o As CObject) If(TypeOf o Is CReal, DirectCast(o, CReal).Value, CDbl(DirectCast(o, CInteger).Value))
+                    If op.OpCode.Name = "BT" Then x = 0
+                    If op.OpCode.Name = "Td" Then x += number(op.Operands(0))
+                    If op.OpCode.Name = "Tm" Then x = number(op.Operands(4))
+                    If op.OpCode.Name = "Tj" Then result.Add(New KeyValuePair(Of String, Double)(DirectCast(op.Operands(0), CString).Value, x))
+                Next
+            Next
+        End Using
+        Return result
+    End Function
+
+    <Fact>
+    Public Sub FlowLaysItsTextInColumnsAndRows()
+        Dim starts = TextStarts(Press("Flow_Click"))
+        Dim first = Function(n As String) starts.First(Function(t) t.Key.StartsWith(n & ". Lorem")).Value
+        Dim last = Function(n As String) starts.Last(Function(t) t.Key.StartsWith(n & ". Lorem")).Value
+        ' By columns: the left column (40%) goes on in the right one.
+        Assert.True(first("6") > first("1") + 150, first("6") & " / " & first("1"))
+        ' By rows: three paragraphs of 30% side by side, the fourth starts the next row.
+        Assert.True(last("2") > last("1") + 100 AndAlso last("3") > last("2") + 100, last("2") & " / " & last("1"))
+        Assert.Equal(last("1"), last("4"), 1)
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceLinksLabelledAddresses()
+        Dim file As String = Press("Invoice_Click")
+        Assert.Contains("Web: www.myCompany.com", Texts(file))
+        Using document As PdfDocument = PdfReader.Open(file, PdfDocumentOpenMode.Import)
+            Dim links = document.Pages(0).Annotations.Cast(Of PdfSharp.Pdf.Annotations.PdfAnnotation)().Select(Function(a) a.Elements.GetDictionary("/A").Elements.GetString("/URI")).ToList()
+            Assert.Equal({"http://www.myCompany.com", "mailto:sales@myCompany.com", "mailto:name@myCustomer.com"}, links)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub FontEmbedding()
         AssertWrites("FontEmbedding_Click", Res.FontEmbedding_ContentHeader)

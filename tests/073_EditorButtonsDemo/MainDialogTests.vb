@@ -202,6 +202,17 @@ Public Class MainDialogTests
     End Sub
 
     <Fact>
+    Public Sub TextEditor_ShowsItsButtons_AndClickingTheShownCutButtonCutsTheText()
+        Dim editor = dialog.ultraTextEditor1
+        Dim shown = editor.Controls.OfType(Of Button)().ToList()
+        Assert.Equal({"Undo", "Cut", "Copy", "Paste"}, shown.OrderBy(Function(b) b.Left).Select(Function(b) b.Text).ToArray())
+        editor.Text = "alpha beta"
+        editor.Select(0, 6)
+        shown.Single(Function(b) b.Text = "Cut").PerformClick()
+        Assert.Equal("beta", editor.Text)
+    End Sub
+
+    <Fact>
     Public Sub MaskedEditorButtons_CutAndPasteTheText()
         Dim editor = dialog.ultraMaskedEdit1
         editor.Text = "12345"

@@ -119,6 +119,8 @@ Public Class Form1Tests
             Application.DoEvents()
             Assert.Equal(3, form.ultraTree1.Nodes.Count)
             Assert.Equal("Baker", form.ultraTree1.Nodes(0).Cells("LastName").Value)
+            ' A customer node shows its first visible column (FirstName; CustomerID is hidden), not its ID.
+            Assert.Equal(form.ultraTree1.Nodes(0).Cells("FirstName").Value, form.ultraTree1.Nodes(0).Text)
             Assert.Equal(2, form.ultraTree1.Nodes(0).Nodes.Count)
             Assert.Equal(149.97D, form.ultraTree1.Nodes(0).Nodes(0).Cells("Total").Value)
         Finally

@@ -91,6 +91,9 @@ Public Class Form1Tests
             Application.DoEvents()
             Assert.Equal(4, form.treePatients.Nodes.Count)
             Assert.Equal(3, DirectCast(form.uddHospitals.DataSource, DataTable).Rows.Count)
+            ' In the free-form view the first patient's line shows the name cells of its column set, not its key.
+            Dim label = DirectCast(form.treePatients.UIElement.GetDescendant(GetType(NodeTextUIElement)), NodeTextUIElement)
+            Assert.Equal("First Name: Ann   Middle Name: Beth   Last Name: Lee", label.Text)
         Finally
             form.Close()
         End Try

@@ -93,6 +93,23 @@ Public Class FrmMainTests
     End Sub
 
     <Fact>
+    Public Sub Generate_TakesTheTintPickedWithTheDownArrow()
+        Dim form As New frmMain()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim tint = Find(Of UltraComboEditor)(form, "cboTint")
+            For i = 1 To 2
+                GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tint, {New KeyEventArgs(Keys.Down)})
+            Next
+
+            Assert.Equal(0.5, DirectCast(Generate(form).GetCell("B3").CellFormat.Fill, CellFillPattern).BackgroundColorInfo.Tint.Value, 6)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Generate_ByDefault_WritesARectangularGradientFromTheCentre()
         Dim form As New frmMain()
         Try

@@ -148,6 +148,8 @@ Public Class Form1Tests
             Dim shown = form.ultraTree1.Nodes.Where(Function(n) n.Visible).ToArray()
             Assert.Equal("Morgan", shown.Single().Cells("Last Name").Value)
             Assert.Equal({"Carter", "Diaz"}, shown(0).Nodes.Select(Function(n) CStr(n.Cells("Last Name").Value)).ToArray())
+            ' Each node shows its NodeTextColumn, Last Name.
+            Assert.Equal({"Carter", "Diaz"}, shown(0).Nodes.Select(Function(n) n.Text).ToArray())
         Finally
             form.Close()
         End Try

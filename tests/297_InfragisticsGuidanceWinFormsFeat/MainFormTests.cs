@@ -1,6 +1,7 @@
 using System;
 using System.IO;
 using System.Linq;
+using System.Drawing;
 using System.Reflection;
 using System.Windows.Forms;
 using Infragistics.Guidance.WinForms.FeatureBrowser.Domain;
@@ -155,6 +156,29 @@ namespace FeatureBrowser.Tests
             Assert.True(this.Explorer.Groups[1].Selected);
             Assert.True(this.TreeOf(1).Nodes[0].Nodes[0].Selected);
             Assert.Equal("Basics > Node Styles", this.Field<UltraLabel>("selectedItemName").Text);
+        }
+
+        [Fact]
+        public void TypingIntoTheSearchBox_ShowsTheText_AndAsksForMatches()
+        {
+            this.ShowWithCategories();
+            string asked = null;
+            ((IFeatureBrowserView)this.form).RequestMatchingSamples += (s, e) => asked = e.SearchText;
+            UltraCombo combo = (UltraCombo)typeof(SampleSearchControl).GetField("searchCombo", Any).GetValue(this.Field<SampleSearchControl>("_sampleSearchControl"));
+            foreach (char c in "nodx\be")
+                typeof(Control).GetMethod("OnKeyPress", Any).Invoke(combo, new object[] { new KeyPressEventArgs(c) });
+            Assert.Equal("node", combo.Text);
+            Assert.Equal("node", asked);
+        }
+
+        [Fact]
+        public void TheRunButton_LiesBesideTheCategories()
+        {
+            this.ShowWithCategories();
+            UltraButton run = this.Field<UltraButton>("launchButton");
+            Rectangle onForm = this.form.RectangleToClient(run.RectangleToScreen(run.ClientRectangle));
+            Assert.False(onForm.IntersectsWith(this.Explorer.Bounds));
+            Assert.True(this.form.ClientRectangle.Contains(onForm));
         }
 
         [Fact]

@@ -266,6 +266,33 @@ namespace InfragisticsWinUltraWinScheduleS342.Tests
         }
 
         [Fact]
+        public void MainDayView_ShadesTheOwnersNonWorkingHours_AfterTheDialogCopiesThem()
+        {
+            frmMain main = new frmMain();
+            try
+            {
+                main.Show();
+                UltraDayView dayView = Field<UltraDayView>(main, "dayView");
+                Owner original = Field<UltraCalendarInfo>(main, "calendarInfo").Owners["OneCalendar"];
+                Owner edited = new Owner("OneCalendar", "One Calendar");
+                edited.DayOfWeekSettings[DateTime.Today.DayOfWeek].IsWorkDay = Infragistics.Win.DefaultableBoolean.True;
+                edited.DayOfWeekSettings[DateTime.Today.DayOfWeek].WorkingHours.Add(new TimeRange(TimeSpan.FromHours(10), TimeSpan.FromHours(12)));
+                typeof(frmOwnerTimeSlotSettings).GetMethod("CopyTimeSlotSettings", Instance | BindingFlags.Static).Invoke(null, new object[] { edited, original });
+                Bitmap shot = new Bitmap(dayView.Width, dayView.Height);
+                dayView.DrawToBitmap(shot, new Rectangle(Point.Empty, dayView.Size));
+                // The first calendar's column: the pixel at 9:00 (before its hours), 10:30 (in them) and 12:30 (after them).
+                Func<double, Color> at = hours => shot.GetPixel(dayView.Width / 3, Enumerable.Range(0, dayView.Height).First(y => dayView.DateTimeFromPoint(new Point(dayView.Width / 3, y)) == DateTime.Today.AddHours(hours)) + 5);
+                Assert.Equal(Color.White.ToArgb(), at(10.5).ToArgb());
+                Assert.NotEqual(Color.White.ToArgb(), at(9).ToArgb());
+                Assert.Equal(at(9).ToArgb(), at(12.5).ToArgb());
+            }
+            finally
+            {
+                main.Close();
+            }
+        }
+
+        [Fact]
         public void Exit_ClosingWithCancel_KeepsTheDialogOpen()
         {
             RunSettings((form, owner, original) =>

@@ -303,6 +303,9 @@ namespace SamplesBrowser.Tests
 					// The grid lies inside the dialog, so the description and the help button are in view; the action buttons are off the form.
 					Assert.True(grid.Right <= grid.Parent.ClientSize.Width);
 					Assert.True(cellRect("Description").Right <= grid.ClientSize.Width && cellRect("Error Help").Right <= grid.ClientSize.Width);
+					// The columns were auto-resized to their texts: the error type is shown whole, the description gets the rest of the grid.
+					Assert.True(TextRenderer.MeasureText(missing.Cells["ErrorType"].Text, grid.Font).Width < cellRect("ErrorType").Width);
+					Assert.True(cellRect("Description").Width > grid.ClientSize.Width / 2);
 					Assert.False(Get<Control>(dialog, "uddbActionsRenderer").Visible);
 
 					// Clicking the Actions cell hosts the drop-down button there, captioned by the cell, and drops down the actions for that error.

@@ -235,6 +235,8 @@ Public Class FormsBTests
             Dim g As UltraGrid = Grid(f)
             Dim records As ArrayList = CType(Ctl(f, "dataList"), ArrayList)
             Assert.Equal(100000, uds.Rows.Count)
+            ' The grid (its header and first rows) lies between the title panel and the description.
+            Assert.False(g.Bounds.IntersectsWith(CType(Ctl(f, "Panel1"), Control).Bounds))
             ' Sorting by Text (descending) sorts the records themselves.
             Dim band As UltraGridBand = g.DisplayLayout.Bands(0)
             band.SortedColumns.Add("Text", True, False)
@@ -407,28 +409,31 @@ Public Class FormsBTests
     <Fact>
     Public Sub UltraDropDownPickFillsTheNewDetailRow()
         Dim f As New frmUltraDropDown()
-        Dim products As New UltraGrid()
         Try
             f.Show()
             Dim g As UltraGrid = Grid(f, "ultraGrid1")
             Dim dropDown As UltraDropDown = CType(Ctl(f, "UltraDropDown1"), UltraDropDown)
             Assert.Same(dropDown, g.DisplayLayout.Bands(2).Columns("ProductID").ValueList)
-            Assert.Equal("Sprocket", dropDown.GetText(2))
+            Assert.False(dropDown.Visible)
             ' Load added a detail row under the first invoice and made it active.
             Dim added As UltraGridRow = g.ActiveRow
             Assert.Equal(2, added.Band.Index)
-            ' The drop-down's selected row (here a row over the same products) fills the detail.
-            products.BindingContext = f.BindingContext
-            products.DataSource = New InvoiceData("").Products
-            Invoke(f, "UltraDropDown1_RowSelected", dropDown, New RowSelectedEventArgs() With {.Row = products.Rows(2)})
-            Invoke(f, "ultraGrid1_AfterCellListCloseUp", g, New CellEventArgs(added.Cells("ProductID")))
+            ' Editing the Product cell lists the drop-down's rows; picking Sprocket fills the detail.
+            g.ActiveCell = added.Cells("ProductID")
+            Assert.True(g.PerformAction(UltraGridAction.EnterEditMode))
+            Dim list As ComboBox = g.Controls.OfType(Of ComboBox)().Single()
+            Assert.Equal("Sprocket   SKU-1003   $.95", list.GetItemText(list.Items(2)))
+            list.SelectedIndex = 2
+            Invoke(list, "OnSelectionChangeCommitted", EventArgs.Empty)
+            Invoke(list, "OnDropDownClosed", EventArgs.Empty)
+            g.PerformAction(UltraGridAction.ExitEditMode)
+            Assert.Equal("Sprocket", added.Cells("ProductID").Text)
             Assert.Equal("SKU# SKU-1003", added.Cells("Description").Value)
             Assert.Equal(1, added.Cells("Quantity").Value)
             Assert.Equal(0.95D, added.Cells("Total").Value)
             CType(Ctl(f, "chkEnableAlphaBlending"), CheckBox).Checked = True
             Assert.Equal(Infragistics.Win.AlphaBlendMode.Enabled, g.AlphaBlendMode)
         Finally
-            products.Dispose()
             f.Dispose()
         End Try
     End Sub

@@ -116,6 +116,21 @@ namespace ToolbarsManagerDemo.Tests
         }
 
         [Fact]
+        public void TaskPane_ShowsTheExplorerBarFirst_AndItsHeaderSwitchesToTheGrid()
+        {
+            Run((form, menu, manager) =>
+            {
+                UltraGrid grid = Field<UltraGrid>(menu, "ultraGrid1");
+                Control bar = Field<Control>(menu, "ultraExplorerBar1");
+                Assert.True(bar.Visible && !grid.Visible);
+                ToolStripMenuItem header = (ToolStripMenuItem)Shown(menu, i => i.Text.StartsWith(Properties.Resources.TaskPane_Tool2));
+                header.DropDownItems.Cast<ToolStripItem>().Single(i => i.Text == Properties.Resources.TaskPane_Tool1).PerformClick();
+                Application.DoEvents();
+                Assert.True(grid.Visible && !bar.Visible);
+            });
+        }
+
+        [Fact]
         public void ClickingAToolThatIsNoListItem_OpensNothing()
         {
             Run((form, menu, manager) =>

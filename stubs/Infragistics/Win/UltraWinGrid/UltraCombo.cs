@@ -216,6 +216,21 @@ namespace Infragistics.Win.UltraWinGrid
 			base.OnKeyPress(e);
 			if (!e.Handled && this.autoSuggest.KeyPress(e.KeyChar, this.Text, Math.Min(this.typedLength, (this.Text ?? string.Empty).Length), int.MaxValue))
 				e.Handled = true;
+			else if (!e.Handled && this.Editable && (e.KeyChar == '\b' || !char.IsControl(e.KeyChar)))
+			{
+				// Where nothing completes, an editable combo takes the typed character at the end (backspace removes the last one).
+				string text = this.Text ?? string.Empty;
+				text = e.KeyChar != '\b' ? text + e.KeyChar : text.Length > 0 ? text.Substring(0, text.Length - 1) : text;
+				this.typedLength = text.Length;
+				this.Text = text;
+				e.Handled = true;
+			}
+		}
+
+		/// <summary>Whether typing goes into the text (every style but DropDownList).</summary>
+		private bool Editable
+		{
+			get { return this.DropDownStyle != UltraComboStyle.DropDownList; }
 		}
 
 		protected override void OnKeyDown(System.Windows.Forms.KeyEventArgs e)
@@ -272,8 +287,8 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>A click drops down the rows' display texts; picking one selects its row.</summary>
 		protected override void OnMouseDown(System.Windows.Forms.MouseEventArgs e)
 		{
-			// Where typing completes, a click on the text takes the focus for typing; the arrow drops the list down.
-			if (e.Button != System.Windows.Forms.MouseButtons.Left || (this.autoSuggest.Active && e.X < this.Width - 18))
+			// Where the text takes typing, a click on it takes the focus; the arrow drops the list down.
+			if (e.Button != System.Windows.Forms.MouseButtons.Left || ((this.autoSuggest.Active || this.Editable) && e.X < this.Width - 18))
 			{
 				this.Focus();
 				base.OnMouseDown(e);
@@ -283,8 +298,15 @@ namespace Infragistics.Win.UltraWinGrid
 			foreach (UltraGridRow row in this.Rows)
 			{
 				UltraGridRow picked = row;
-				menu.Items.Add(Convert.ToString(ItemMember(row.ListObject, this.DisplayMember)), null, (sender, args) => { this.SelectedRow = picked; this.Invalidate(); });
+				menu.Items.Add(Convert.ToString(ItemMember(row.ListObject, this.DisplayMember)), null, (sender, args) => { this.SelectedRow = picked; this.Invalidate(); this.PerformAction(UltraComboAction.CloseDropdown); });
 			}
+			// The list is dropped down while the menu shows; its closing (after a pick, or dismissed) raises AfterCloseUp.
+			menu.Closed += (sender, args) =>
+			{
+				if (args.CloseReason != System.Windows.Forms.ToolStripDropDownCloseReason.ItemClicked)
+					this.PerformAction(UltraComboAction.CloseDropdown);
+			};
+			this.IsDroppedDown = true;
 			menu.Show(this, new System.Drawing.Point(0, this.Height));
 		}
 

@@ -13,6 +13,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public UltraDropDown()
 		{
 			this.displayLayout.grid = this;
+			// The drop-down shows only as a cell's list: on its form it takes no place.
+			this.Visible = false;
 		}
 
 		public UltraGridLayout DisplayLayout
@@ -129,6 +131,30 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 			index = -1;
 			return null;
+		}
+
+		/// <summary>The rows a cell's list shows: each row's value member is the value, the texts of its visible columns the line.</summary>
+		internal System.Collections.Generic.List<ValueListItem> GetRowItems()
+		{
+			System.Collections.Generic.List<ValueListItem> items = new System.Collections.Generic.List<ValueListItem>();
+			for (int i = 0; i < this.ItemCount; i++)
+			{
+				System.Collections.Generic.List<string> texts = new System.Collections.Generic.List<string>();
+				if (this.rows != null && i < this.rows.Count)
+					foreach (UltraGridColumn column in this.displayLayout.Bands[0].Columns)
+						if (!column.Hidden)
+							texts.Add(this.rows[i].Cells[column].Text);
+				items.Add(new ValueListItem(this.Field(i, this.ValueMember), texts.Count > 0 ? string.Join("   ", texts) : this.GetText(i)));
+			}
+			return items;
+		}
+
+		/// <summary>A row picked from a cell's list is selected (RowSelected).</summary>
+		internal void SelectRow(int index)
+		{
+			this.selectedItemIndex = index;
+			if (this.RowSelected != null && this.rows != null && index >= 0 && index < this.rows.Count)
+				this.RowSelected(this, new RowSelectedEventArgs { Row = this.rows[index] });
 		}
 
 		/// <summary>The stand-in's drop-down never opens.</summary>

@@ -909,9 +909,23 @@ namespace Infragistics.Win.UltraWinGrid
 		internal const int BandIndent = 16;
 		private int scrollOffset;
 
+		/// <summary>A text line, or the layout's DefaultRowHeight where it is set higher; where rows size to their content (RowSizing Auto...), as high as the tallest control that draws a cell.</summary>
 		internal int LineHeight
 		{
-			get { return this.Font.Height + 6; }
+			get
+			{
+				int height = Math.Max(this.Font.Height + 6, this.displayLayout.Override.DefaultRowHeight);
+				RowSizing sizing = this.displayLayout.Override.RowSizing;
+				if (sizing == RowSizing.AutoFixed || sizing == RowSizing.AutoFree)
+					foreach (UltraGridBand band in this.displayLayout.Bands)
+						foreach (UltraGridColumn column in band.Columns)
+						{
+							Infragistics.Win.UltraWinEditors.UltraControlContainerEditor container = column.EditorComponent as Infragistics.Win.UltraWinEditors.UltraControlContainerEditor;
+							if (container != null && container.RenderingControl != null && !column.Hidden)
+								height = Math.Max(height, container.RenderingControl.Height);
+						}
+				return height;
+			}
 		}
 
 		/// <summary>The lines shown, top to bottom: a RowsCollection stands for the caption line of its band, an UltraGridRow for a row, a List&lt;SummaryValue&gt; for a summary line.</summary>
@@ -953,20 +967,27 @@ namespace Infragistics.Win.UltraWinGrid
 			lines.AddRange(rows.SummaryValues.GetLines(false));
 		}
 
-		/// <summary>The bounds of the band's shown columns (ordered by visible position) on the line at y: a button column is two lines wide, the others share the rest.</summary>
+		/// <summary>The bounds of the band's shown columns (ordered by visible position) on the line at y: a button column is two lines wide, a column whose width was set is that wide, the others share the rest.</summary>
 		private List<KeyValuePair<UltraGridColumn, Rectangle>> GetCellBounds(UltraGridBand band, int y)
 		{
 			List<UltraGridColumn> columns = band.Columns.Where(c => !c.Hidden).OrderBy(c => c.Header.VisiblePosition).ToList();
 			int indent = this.RowIndent(band);
 			int buttonWidth = 2 * this.LineHeight;
 			int buttonColumns = columns.Count(c => c.Style == ColumnStyle.Button);
-			int textColumns = columns.Count - buttonColumns;
-			int width = textColumns == 0 ? 0 : Math.Max(0, this.ClientSize.Width - indent - buttonColumns * buttonWidth) / textColumns;
+			// A text column whose width was set keeps it; the others share what is left.
+			int setWidths = columns.Where(c => c.Style != ColumnStyle.Button && c.WidthSet).Sum(c => c.Width);
+			int textColumns = columns.Count(c => c.Style != ColumnStyle.Button && !c.WidthSet);
+			int room = Math.Max(0, this.ClientSize.Width - indent - buttonColumns * buttonWidth);
+			int width = textColumns == 0 ? 0 : Math.Max(0, room - setWidths) / textColumns;
+			// With no horizontal scrolling here, a set width that overruns the grid is narrowed to the room left.
+			int setUsed = 0;
 			List<KeyValuePair<UltraGridColumn, Rectangle>> bounds = new List<KeyValuePair<UltraGridColumn, Rectangle>>();
 			int x = indent;
 			foreach (UltraGridColumn column in columns)
 			{
-				int columnWidth = column.Style == ColumnStyle.Button ? buttonWidth : width;
+				int columnWidth = column.Style == ColumnStyle.Button ? buttonWidth : column.WidthSet ? Math.Min(column.Width, Math.Max(0, room - setUsed)) : width;
+				if (column.Style != ColumnStyle.Button && column.WidthSet)
+					setUsed += columnWidth;
 				bounds.Add(new KeyValuePair<UltraGridColumn, Rectangle>(column, new Rectangle(x, y, columnWidth, this.LineHeight)));
 				x += columnWidth;
 			}
@@ -1482,8 +1503,16 @@ namespace Infragistics.Win.UltraWinGrid
 				combo.SelectionChangeCommitted += (s, e) =>
 				{
 					ValueListItem item = (ValueListItem)combo.SelectedItem;
+					UltraDropDown dropDown = cell.Column.ValueList as UltraDropDown;
+					if (dropDown != null)
+						dropDown.SelectRow(combo.SelectedIndex);
 					this.SetEditorValue(cell, item == null ? null : item.DataValue);
 					this.RaiseCellChange(cell);
+				};
+				combo.DropDownClosed += (s, e) =>
+				{
+					if (this.AfterCellListCloseUp != null)
+						this.AfterCellListCloseUp(this, new CellEventArgs(cell));
 				};
 				control = combo;
 			}
@@ -1502,6 +1531,11 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 			control.Bounds = bounds.Value;
 			control.Font = this.Font;
+			// A list is as wide as its longest line (a drop-down grid's row shows all its columns).
+			ComboBox list = control as ComboBox;
+			if (list != null)
+				foreach (ValueListItem item in items)
+					list.DropDownWidth = Math.Max(list.DropDownWidth, TextRenderer.MeasureText(item.DisplayText ?? string.Empty, this.Font).Width + SystemInformation.VerticalScrollBarWidth + 4);
 			control.KeyDown += this.OnEditControlKeyDown;
 			control.Leave += (s, e) => this.EndCellEdit(true);
 			this.editCell = cell;
@@ -1522,9 +1556,12 @@ namespace Infragistics.Win.UltraWinGrid
 			return true;
 		}
 
-		/// <summary>The items a column's value list or editor control offers (null when it has none to list).</summary>
+		/// <summary>The items a column's value list (a drop-down grid's rows) or editor control offers (null when it has none to list).</summary>
 		private static IList GetListItems(UltraGridColumn column)
 		{
+			UltraDropDown dropDown = column.ValueList as UltraDropDown;
+			if (dropDown != null && dropDown.ItemCount > 0)
+				return dropDown.GetRowItems();
 			ValueList valueList = column.ValueList as ValueList;
 			if (valueList != null && valueList.ValueListItems.Count > 0)
 				return valueList.ValueListItems;

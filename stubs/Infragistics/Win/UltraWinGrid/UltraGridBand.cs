@@ -83,9 +83,34 @@ namespace Infragistics.Win.UltraWinGrid
 		public bool CardView { get; set; }
 		public UltraGridCardSettings CardSettings { get; } = new UltraGridCardSettings();
 
-		/// <summary>A plain stand-in: the columns keep their widths.</summary>
+		/// <summary>Makes each shown column (hidden ones too when asked) as wide as its widest text: its caption (with room for the header's buttons) and its cells' texts in the grid's rows of this band.</summary>
 		public void PerformAutoResizeColumns(bool sizeHiddenColumns, PerformAutoSizeType autoSizeType)
 		{
+			UltraGrid grid = this.Layout == null ? null : this.Layout.Grid;
+			if (grid == null)
+				return;
+			System.Collections.Generic.List<UltraGridRow> rows = new System.Collections.Generic.List<UltraGridRow>();
+			this.CollectRows(grid.Rows, rows);
+			foreach (UltraGridColumn column in this.Columns)
+			{
+				if (column.Hidden && !sizeHiddenColumns)
+					continue;
+				int width = System.Windows.Forms.TextRenderer.MeasureText(column.Header.Caption ?? string.Empty, grid.Font).Width + 18 + grid.LineHeight;
+				foreach (UltraGridRow row in rows)
+					width = System.Math.Max(width, System.Windows.Forms.TextRenderer.MeasureText(row.Cells[column].Text ?? string.Empty, grid.Font).Width + 8);
+				column.Width = width;
+			}
+		}
+
+		private void CollectRows(RowsCollection rows, System.Collections.Generic.List<UltraGridRow> found)
+		{
+			foreach (UltraGridRow row in rows)
+			{
+				if (row.Band == this && !(row is UltraGridGroupByRow))
+					found.Add(row);
+				foreach (RowsCollection childRows in row.ChildRowsCollections)
+					this.CollectRows(childRows, found);
+			}
 		}
 
 		/// <summary>Puts HeaderVisible back to its default (false).</summary>

@@ -71,13 +71,21 @@ namespace Infragistics.Win.UltraWinGrid
 		public bool Hidden { get; set; }
 		public bool HiddenWhenParentGroupCollapsed { get; set; }
 		public bool LockedWidth { get; set; }
-		public int Width { get; set; } = 100;
+		private int width = 100;
+		/// <summary>The column's width; once set (by code, the designer or an auto-resize) the grid draws the column at it.</summary>
+		public int Width
+		{
+			get { return this.width; }
+			set { this.width = value; this.WidthSet = true; }
+		}
+		internal bool WidthSet { get; private set; }
 		public int MinWidth { get; set; }
 		public int MaxWidth { get; set; }
 		/// <summary>Puts the width back to its default.</summary>
 		public void ResetWidth()
 		{
 			this.Width = 100;
+			this.WidthSet = false;
 		}
 		public System.ComponentModel.Component EditorComponent { get; set; }
 

@@ -101,8 +101,16 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The grid or drop-down the layout belongs to.</summary>
 		internal UltraGridBase grid;
 		/// <summary>A plain stand-in: columns keep their widths.</summary>
-		public void PerformAutoResizeColumns(bool sizeHiddenColumns, PerformAutoSizeType autoSizeType, AutoResizeColumnWidthOptions columnAutoSizeOptions) { }
-		public void PerformAutoResizeColumns(bool sizeHiddenColumns, PerformAutoSizeType autoSizeType) { }
+		/// <summary>Auto-resizes the columns of each band (see UltraGridBand.PerformAutoResizeColumns).</summary>
+		public void PerformAutoResizeColumns(bool sizeHiddenColumns, PerformAutoSizeType autoSizeType, AutoResizeColumnWidthOptions columnAutoSizeOptions)
+		{
+			this.PerformAutoResizeColumns(sizeHiddenColumns, autoSizeType);
+		}
+		public void PerformAutoResizeColumns(bool sizeHiddenColumns, PerformAutoSizeType autoSizeType)
+		{
+			foreach (UltraGridBand band in this.Bands)
+				band.PerformAutoResizeColumns(sizeHiddenColumns, autoSizeType);
+		}
 
 		/// <summary>True for a copy of a layout made for printing or exporting; the stand-in grids export their display layout itself.</summary>
 		public bool IsExportLayout { get; internal set; }

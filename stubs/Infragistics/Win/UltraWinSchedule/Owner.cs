@@ -148,6 +148,9 @@ namespace Infragistics.Win.UltraWinSchedule
 				recurrence.PatternDaysOfWeek = (RecurrencePatternDaysOfWeek)reader.ReadInt32();
 				ReadTimeSlotSettings(reader, this.RecurringDateSettings.Add(recurrence));
 			}
+			// The views draw the loaded working hours.
+			if (this.CalendarInfo != null)
+				this.CalendarInfo.OnViewChanged();
 		}
 
 		private static void WriteTimeSlotSettings(System.IO.BinaryWriter writer, TimeSlotSettings settings)

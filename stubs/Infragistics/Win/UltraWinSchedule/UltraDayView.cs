@@ -562,6 +562,55 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.dragging = false;
 		}
 
+		/// <summary>Whether the time is in the owner's working hours: per the owner's settings for its date, else for a recurrence
+		/// falling on it, else for its day of the week (its working hours, else its work day's start to end). Settings with
+		/// IsWorkDay False make the day free; where no settings say whether it is a work day, the calendar's day of the week does.</summary>
+		private bool IsWorkingTime(Owner owner, System.DateTime time)
+		{
+			System.Collections.Generic.List<TimeSlotSettings> levels = new System.Collections.Generic.List<TimeSlotSettings>();
+			if (owner.DateSettings[time.Date] != null)
+				levels.Add(owner.DateSettings[time.Date]);
+			foreach (OwnerRecurringDateSettings recurring in owner.RecurringDateSettings)
+				if (recurring.Recurrence.GetDateOfNextOccurrence(time.Date) == time.Date)
+					levels.Add(recurring);
+			DayOfWeekSettings weekday = owner.DayOfWeekSettings[time.DayOfWeek];
+			levels.Add(weekday);
+			DefaultableBoolean workDay = DefaultableBoolean.Default;
+			TimeRangesCollection hours = null;
+			foreach (TimeSlotSettings level in levels)
+			{
+				if (workDay == DefaultableBoolean.Default)
+					workDay = level.IsWorkDay;
+				if (hours == null && level.WorkingHours.Count > 0)
+					hours = level.WorkingHours;
+			}
+			if (workDay == DefaultableBoolean.False || (workDay == DefaultableBoolean.Default && !this.CalendarInfo.DaysOfWeek[time.DayOfWeek].IsWorkDay))
+				return false;
+			if (hours == null)
+				return time.TimeOfDay >= weekday.WorkDayStartTime.TimeOfDay && time.TimeOfDay < weekday.WorkDayEndTime.TimeOfDay;
+			foreach (TimeRange range in hours)
+				if (time.TimeOfDay >= range.StartTime && time.TimeOfDay < range.EndTime)
+					return true;
+			return false;
+		}
+
+		/// <summary>A slot's color: the owner's (else the view's) working or non-working hour appearance, else the owner's color scheme's.</summary>
+		private System.Drawing.Color SlotBackColor(Owner owner, System.DateTime time)
+		{
+			bool working = this.IsWorkingTime(owner, time);
+			System.Drawing.Color color = working
+				? (owner.HasWorkingHourTimeSlotAppearance ? owner.WorkingHourTimeSlotAppearance.BackColor : System.Drawing.Color.Empty)
+				: (owner.HasNonWorkingHourTimeSlotAppearance ? owner.NonWorkingHourTimeSlotAppearance.BackColor : System.Drawing.Color.Empty);
+			if (color.IsEmpty)
+				color = (working ? this.WorkingHourTimeSlotAppearance : this.NonWorkingHourTimeSlotAppearance).BackColor;
+			if (color.IsEmpty)
+			{
+				Outlook2007ColorScheme scheme = owner.Outlook2007ColorScheme ?? owner.GetResolvedOutlook2007ColorScheme(this.CalendarLook);
+				color = working ? scheme.WorkingHourTimeSlotBackColor : scheme.NonWorkingHourTimeSlotBackColor;
+			}
+			return color;
+		}
+
 		/// <summary>Draws a plain grid: the day headers, the slots' start times on the left and a row a slot for each day (the selection highlighted).</summary>
 		protected override void OnPaint(System.Windows.Forms.PaintEventArgs e)
 		{
@@ -618,7 +667,11 @@ namespace Infragistics.Win.UltraWinSchedule
 					System.Drawing.Rectangle cell = new System.Drawing.Rectangle(DescriptorWidth + column * width, y, width - 1, SlotHeight - 1);
 					System.DateTime time = days[column / owners.Count].Date.Add(start);
 					bool selected = this.selectionAnchor != null && time >= this.selectionStart && time < this.selectionEnd;
-					g.FillRectangle(selected ? System.Drawing.SystemBrushes.Highlight : System.Drawing.Brushes.White, cell);
+					if (selected)
+						g.FillRectangle(System.Drawing.SystemBrushes.Highlight, cell);
+					else
+						using (System.Drawing.SolidBrush brush = new System.Drawing.SolidBrush(this.SlotBackColor(owners[column % owners.Count], time)))
+							g.FillRectangle(brush, cell);
 					g.DrawRectangle(System.Drawing.Pens.LightGray, cell);
 				}
 			}

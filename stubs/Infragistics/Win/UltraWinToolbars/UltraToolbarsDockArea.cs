@@ -82,10 +82,9 @@ namespace Infragistics.Win.UltraWinToolbars
 			this.rebuildPending = false;
 			if (this.ToolbarsManager == null || this.IsDisposed)
 				return;
-			// The old rows go once the new ones are made (controls hosted by the navigation toolbar move to the new row first).
+			// The old rows go once the new ones are made (controls hosted by the navigation toolbar and task panes move to the new rows first).
 			Control[] old = new Control[this.Controls.Count];
 			this.Controls.CopyTo(old, 0);
-			this.Controls.Clear();
 			this.builtWidth = this.Width;
 			bool vertical = this.Dock == DockStyle.Left || this.Dock == DockStyle.Right;
 			System.Collections.Generic.List<Control> rows = new System.Collections.Generic.List<Control>();
@@ -109,6 +108,7 @@ namespace Infragistics.Win.UltraWinToolbars
 			}
 			if (this.dockedPosition == DockedPosition.Top && this.ToolbarsManager.NavigationToolbar.Visible)
 				rows.Add(this.CreateNavigationToolbar());
+			this.Controls.Clear();
 			foreach (Control row in old)
 				row.Dispose();
 			int extent = 0;

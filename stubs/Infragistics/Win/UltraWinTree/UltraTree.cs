@@ -245,18 +245,16 @@ namespace Infragistics.Win.UltraWinTree
 				this.ColumnSetGenerated(this, new ColumnSetGeneratedEventArgs(columnSet));
 			if (this.BeforeDataNodesCollectionPopulated != null)
 				this.BeforeDataNodesCollectionPopulated(this, new BeforeDataNodesCollectionPopulatedEventArgs(nodes));
+			// The node's text is its item's value of the set's NodeTextColumn, else of its first visible column.
+			UltraTreeNodeColumn textColumn = columnSet.NodeTextColumn;
+			foreach (UltraTreeNodeColumn column in columnSet.Columns)
+				if (textColumn == null && column.Visible)
+					textColumn = column;
+			System.ComponentModel.PropertyDescriptor textField = textColumn != null ? fields.Find(textColumn.Key, true) : null;
 			foreach (object item in list)
 			{
-				string text = null;
-				foreach (System.ComponentModel.PropertyDescriptor field in fields)
-				{
-					if (typeof(System.Collections.IList).IsAssignableFrom(field.PropertyType))
-						continue;
-					object value = field.GetValue(item);
-					text = value == null ? string.Empty : value.ToString();
-					break;
-				}
-				UltraTreeNode node = nodes.Add(null, text ?? item.ToString());
+				object textValue = textField != null ? textField.GetValue(item) : item;
+				UltraTreeNode node = nodes.Add(null, textValue == null ? string.Empty : textValue.ToString());
 				node.ListObject = item;
 				node.BandName = bandName;
 				foreach (System.ComponentModel.PropertyDescriptor field in fields)
@@ -774,11 +772,35 @@ namespace Infragistics.Win.UltraWinTree
 			{
 				int maxWidth = this.ResolveSetting(node, o => o.MaxLabelWidth, 0);
 				int maxHeight = this.ResolveSetting(node, o => o.MaxLabelHeight, 0);
-				Size size = TextRenderer.MeasureText(this.GetDisplayText(node), this.Font, new Size(maxWidth > 0 ? maxWidth : int.MaxValue, 0), TextFormatFlags.WordBreak | TextFormatFlags.NoPrefix);
+				Size size = TextRenderer.MeasureText(this.GetLabelText(node), this.Font, new Size(maxWidth > 0 ? maxWidth : int.MaxValue, 0), TextFormatFlags.WordBreak | TextFormatFlags.NoPrefix);
 				int height = size.Height + 4;
 				return Math.Max(this.NodeHeight, maxHeight > 0 ? Math.Min(height, maxHeight) : height);
 			}
 			return this.NodeHeight;
+		}
+
+		/// <summary>What the node's label shows: in the free-form view, a node with cell values shows its column set's visible cells (each after its column's caption unless the set's LabelPosition is None, formatted, a value list's text for its value); else its text.</summary>
+		private string GetLabelText(UltraTreeNode node)
+		{
+			UltraTreeColumnSet columnSet = this.ViewStyle == ViewStyle.FreeForm ? node.DisplayColumnSetResolved : null;
+			if (columnSet == null)
+				return this.GetDisplayText(node);
+			List<string> parts = new List<string>();
+			bool anyValue = false;
+			foreach (UltraTreeNodeColumn column in columnSet.Columns)
+			{
+				object value = node.GetCellValue(column);
+				anyValue |= value != null;
+				if (!column.Visible)
+					continue;
+				int index = -1;
+				string text = value == null || value == DBNull.Value ? string.Empty
+					: column.ValueList != null ? column.ValueList.GetText(value, ref index) ?? value.ToString()
+					: value is IFormattable && !string.IsNullOrEmpty(column.Format) ? ((IFormattable)value).ToString(column.Format, null)
+					: value.ToString();
+				parts.Add(columnSet.LabelPosition == NodeLayoutLabelPosition.None ? text : (column.Text ?? column.Key) + ": " + text);
+			}
+			return anyValue ? string.Join("   ", parts) : this.GetDisplayText(node);
 		}
 
 		/// <summary>The node's text as its editor shows it: a value-list item's text for its value, or the owner mask's leading literal text before the value.</summary>
@@ -954,7 +976,7 @@ namespace Infragistics.Win.UltraWinTree
 				int imageWidth = image != null ? NodeImageWidth : 0;
 				if (image != null)
 					element.ChildElements.Add(new ImageUIElement(element, image) { Rect = new Rectangle(rect.X, rect.Y + (rect.Height - 16) / 2, 16, 16) });
-				element.ChildElements.Add(new NodeTextUIElement(element) { Rect = new Rectangle(rect.X + imageWidth, rect.Y, Math.Max(0, rect.Width - imageWidth), rect.Height), Text = this.GetDisplayText(node) });
+				element.ChildElements.Add(new NodeTextUIElement(element) { Rect = new Rectangle(rect.X + imageWidth, rect.Y, Math.Max(0, rect.Width - imageWidth), rect.Height), Text = this.GetLabelText(node) });
 			}
 		}
 
@@ -992,7 +1014,7 @@ namespace Infragistics.Win.UltraWinTree
 				return new Rectangle(textX, top, editorSize.Width, height);
 			int maxWidth = this.ResolveSetting(node, o => o.MaxLabelWidth, 0);
 			bool multiline = this.ResolveSetting(node, o => o.Multiline, DefaultableBoolean.Default) == DefaultableBoolean.True;
-			Size textSize = TextRenderer.MeasureText(multiline ? this.GetDisplayText(node) : OneLine(this.GetDisplayText(node)), this.Font, new Size(multiline && maxWidth > 0 ? maxWidth : int.MaxValue, 0), (multiline ? TextFormatFlags.WordBreak : TextFormatFlags.SingleLine) | TextFormatFlags.NoPrefix);
+			Size textSize = TextRenderer.MeasureText(multiline ? this.GetLabelText(node) : OneLine(this.GetLabelText(node)), this.Font, new Size(multiline && maxWidth > 0 ? maxWidth : int.MaxValue, 0), (multiline ? TextFormatFlags.WordBreak : TextFormatFlags.SingleLine) | TextFormatFlags.NoPrefix);
 			int width = textSize.Width + 4 + (this.ShowsEditorButton(node) ? 16 : 0);
 			if (maxWidth > 0)
 				width = Math.Min(width, maxWidth);

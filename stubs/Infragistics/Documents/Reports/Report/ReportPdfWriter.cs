@@ -92,6 +92,7 @@ namespace Infragistics.Documents.Reports.Report
 				bottom = Math.Min(bottom, pageHeight - margins.Bottom - 20 + section.PageNumbering.OffsetY);
 			float width = Math.Max(1, pageWidth - margins.Left - margins.Right);
 			List<Strip> header = new List<Strip>(), body = new List<Strip>();
+			flowPageHeight = bottom - top;
 			foreach (ReportElement item in section.Items)
 			{
 				Band.BandElement band = item as Band.BandElement;
@@ -190,7 +191,9 @@ namespace Infragistics.Documents.Reports.Report
 			{
 				Tree.TreeElement tree = item as Tree.TreeElement;
 				Table.TableElement table = item as Table.TableElement;
-				if (item is ContainerElement)
+				if (item is Flow.FlowElement)
+					AddFlowStrips((Flow.FlowElement)item, x, width, strips, measure);
+				else if (item is ContainerElement)
 				{
 					AddSpace(strips, item.Margins.Top);
 					AddStrips(((ContainerElement)item).Content, x, width, strips, measure);
@@ -232,6 +235,158 @@ namespace Infragistics.Documents.Reports.Report
 			}
 		}
 
+		/// <summary>The height a flow may fill before it goes on to the next page.</summary>
+		private static float flowPageHeight = 600;
+
+		/// <summary>A flow with columns fills its columns one after the other, as high as needed to hold its items evenly (at most a page, then it goes on in a new band); without columns its items sit side by side, as many in a row as their widths allow.</summary>
+		private static void AddFlowStrips(Flow.FlowElement flow, float x, float width, List<Strip> strips, XGraphics measure)
+		{
+			List<ReportElement> items = new List<ReportElement>(flow.Content);
+			float flowWidth = Math.Min(width - flow.Margins.Left - flow.Margins.Right, Fixed(flow.Width, width));
+			float flowX = x + flow.Margins.Left, innerX = flowX + flow.Paddings.Left;
+			float inner = Math.Max(1, flowWidth - flow.Paddings.Left - flow.Paddings.Right);
+			// Each band (a row of items, or a page of columns): what it draws at its x, one item under the other.
+			List<List<KeyValuePair<float, List<Strip>>>> bands = new List<List<KeyValuePair<float, List<Strip>>>>();
+			List<float> heights = new List<float>();
+			Func<List<Strip>, float> total = list => { float h = 0; foreach (Strip s in list) h += s.Height; return h; };
+			if (flow.Columns.Count == 0)
+			{
+				for (int i = 0; i < items.Count; )
+				{
+					List<KeyValuePair<float, List<Strip>>> band = new List<KeyValuePair<float, List<Strip>>>();
+					float used = 0, height = 0;
+					while (i < items.Count)
+					{
+						ReportElement item = items[i];
+						float slot = Math.Min(inner, Fixed(item.Width, inner) + item.Margins.Left + item.Margins.Right);
+						if (band.Count > 0 && used + slot > inner + 0.01)
+							break;
+						List<Strip> own = new List<Strip>();
+						// The item's width is its share of the whole flow, placed after the items before it in the row.
+						AddStrips(new[] { item }, innerX + used, inner, own, measure);
+						band.Add(new KeyValuePair<float, List<Strip>>(0, own));
+						height = Math.Max(height, total(own));
+						used += slot;
+						i++;
+					}
+					bands.Add(band);
+					heights.Add(height);
+				}
+			}
+			else
+			{
+				float[] columnX = new float[flow.Columns.Count], columnWidth = new float[flow.Columns.Count];
+				float cx = innerX;
+				for (int c = 0; c < flow.Columns.Count; c++)
+				{
+					float w = Math.Min(innerX + inner - cx, Fixed(flow.Columns[c].Width, inner));
+					if (flow.Columns[c].Width == null)
+						w = inner / flow.Columns.Count;
+					columnX[c] = cx;
+					columnWidth[c] = w;
+					cx += w;
+				}
+				// The items' strips at each column's width (inside its paddings).
+				List<Strip>[,] laid = new List<Strip>[items.Count, flow.Columns.Count];
+				for (int c = 0; c < flow.Columns.Count; c++)
+					for (int i = 0; i < items.Count; i++)
+					{
+						Paddings paddings = flow.Columns[c].Paddings;
+						laid[i, c] = new List<Strip>();
+						AddStrips(new[] { items[i] }, columnX[c] + paddings.Left, Math.Max(1, columnWidth[c] - paddings.Left - paddings.Right), laid[i, c], measure);
+					}
+				// How many items from the first fill the columns at the height.
+				Func<int, float, int> fill = (first, limit) =>
+				{
+					int i = first;
+					for (int c = 0; c < flow.Columns.Count && i < items.Count; c++)
+					{
+						float used = 0;
+						while (i < items.Count && (used == 0 || used + total(laid[i, c]) <= limit))
+							used += total(laid[i++, c]);
+					}
+					return i;
+				};
+				float page = Math.Max(50, flowPageHeight - flow.Paddings.Top - flow.Paddings.Bottom - flow.Margins.Top - flow.Margins.Bottom);
+				for (int first = 0; first < items.Count; )
+				{
+					float limit = page;
+					if (fill(first, page) >= items.Count)
+					{
+						float low = 0, high = page;
+						while (high - low > 1)
+						{
+							float mid = (low + high) / 2;
+							if (fill(first, mid) >= items.Count) high = mid; else low = mid;
+						}
+						limit = high;
+					}
+					List<KeyValuePair<float, List<Strip>>> band = new List<KeyValuePair<float, List<Strip>>>();
+					float height = 0;
+					int i = first;
+					for (int c = 0; c < flow.Columns.Count && i < items.Count; c++)
+					{
+						List<Strip> column = new List<Strip>();
+						while (i < items.Count && (column.Count == 0 || total(column) + total(laid[i, c]) <= limit))
+							column.AddRange(laid[i++, c]);
+						band.Add(new KeyValuePair<float, List<Strip>>(0, column));
+						height = Math.Max(height, total(column));
+					}
+					first = i;
+					bands.Add(band);
+					heights.Add(height);
+				}
+			}
+			AddSpace(strips, flow.Margins.Top);
+			for (int b = 0; b < bands.Count; b++)
+			{
+				List<KeyValuePair<float, List<Strip>>> band = bands[b];
+				bool firstBand = b == 0, lastBand = b == bands.Count - 1;
+				float contentHeight = heights[b];
+				float height = heights[b] + (firstBand ? flow.Paddings.Top : 0) + (lastBand ? flow.Paddings.Bottom : 0);
+				strips.Add(new Strip
+				{
+					Height = height,
+					Draw = (g, y) =>
+					{
+						XRect rect = new XRect(flowX, y, flowWidth, height);
+						DrawBackground(g, flow, rect);
+						Border all = flow.Borders != null ? flow.Borders.All : null;
+						if (all != null && all.Pen != null)
+						{
+							XPen pen = ToXPen(all.Pen);
+							g.DrawLine(pen, rect.Left, rect.Top, rect.Left, rect.Bottom);
+							g.DrawLine(pen, rect.Right, rect.Top, rect.Right, rect.Bottom);
+							if (firstBand) g.DrawLine(pen, rect.Left, rect.Top, rect.Right, rect.Top);
+							if (lastBand) g.DrawLine(pen, rect.Left, rect.Bottom, rect.Right, rect.Bottom);
+						}
+						float top = y + (firstBand ? flow.Paddings.Top : 0);
+						for (int c = 0; c < flow.Columns.Count; c++)
+						{
+							Border right = flow.Columns[c].Borders != null ? flow.Columns[c].Borders.Right : null;
+							if (right != null && right.Pen != null && c < band.Count)
+							{
+								float lineX = (float)flowX + flow.Paddings.Left;
+								for (int k = 0; k <= c; k++)
+									lineX += Math.Min(inner, Fixed(flow.Columns[k].Width, inner));
+								g.DrawLine(ToXPen(right.Pen), lineX, top, lineX, top + contentHeight);
+							}
+						}
+						foreach (KeyValuePair<float, List<Strip>> part in band)
+						{
+							float partY = top;
+							foreach (Strip strip in part.Value)
+							{
+								strip.Draw(g, partY);
+								partY += strip.Height;
+							}
+						}
+					}
+				});
+			}
+			AddSpace(strips, flow.Margins.Bottom);
+		}
+
 		/// <summary>A text on its own is wrapped to its width and written a line per strip (so it flows over pages), inside its margins and paddings.</summary>
 		private static void AddTextStrips(Text.TextElement text, float x, float width, List<Strip> strips, XGraphics measure)
 		{
@@ -255,7 +410,7 @@ namespace Infragistics.Documents.Reports.Report
 						DrawBackground(g, text, new XRect(textX, y, textWidth, lineHeight));
 						if (text.Heading != TextHeading.None && (object)value == (object)lines[0] && g.PdfPage != null)
 							g.PdfPage.Owner.Outlines.Add(text.Content.Replace("\n", " "), g.PdfPage);
-						Text.TextElement lineText = new Text.TextElement(value) { Style = text.Style, Alignment = text.RawAlignment };
+						Text.TextElement lineText = new Text.TextElement(value) { Style = text.Style, Alignment = text.RawAlignment, Links = text.Links };
 						DrawText(g, lineText, new XRect(textX + text.Paddings.Left, y, inner, lineHeight), null);
 					}
 				});
@@ -1004,6 +1159,18 @@ namespace Infragistics.Documents.Reports.Report
 			foreach (string line in lines)
 			{
 				g.DrawString(line, font, brush ?? XBrushes.Black, new XRect(inner.X, y, inner.Width, lineHeight), format);
+				// A linked text on the line becomes a link to its address (targets inside the document stay plain text).
+				foreach (KeyValuePair<string, Hyperlink> link in text.Links)
+				{
+					int at = link.Key.Length > 0 && link.Value.Url != null && !link.Value.Local && !link.Value.Url.StartsWith("#") ? line.IndexOf(link.Key, StringComparison.Ordinal) : -1;
+					if (at < 0 || g.PdfPage == null)
+						continue;
+					double lineWidth = g.MeasureString(line, font).Width;
+					double start = format.Alignment == XStringAlignment.Center ? inner.X + (inner.Width - lineWidth) / 2 : format.Alignment == XStringAlignment.Far ? inner.Right - lineWidth : inner.X;
+					double left = start + (at > 0 ? g.MeasureString(line.Substring(0, at), font).Width : 0);
+					double pageHeight = g.PdfPage.Height.Point;
+					g.PdfPage.AddWebLink(new PdfRectangle(new XPoint(left, pageHeight - y - lineHeight), new XPoint(left + g.MeasureString(link.Key, font).Width, pageHeight - y)), link.Value.Url);
+				}
 				y += lineHeight;
 			}
 			g.Restore(state);

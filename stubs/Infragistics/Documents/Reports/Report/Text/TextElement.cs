@@ -52,9 +52,14 @@ namespace Infragistics.Documents.Reports.Report.Text
 			this.content.Append(text);
 		}
 
+		/// <summary>The linked texts and their links (the PDF writer makes each text a link to its address).</summary>
+		internal System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<string, Hyperlink>> Links = new System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<string, Hyperlink>>();
+
 		public void AddContent(string text, Hyperlink hyperlink)
 		{
 			this.content.Append(text);
+			if (hyperlink != null)
+				this.Links.Add(new System.Collections.Generic.KeyValuePair<string, Hyperlink>(text, hyperlink));
 		}
 
 		public void AddContent(string text, Style style)
@@ -64,7 +69,7 @@ namespace Infragistics.Documents.Reports.Report.Text
 
 		public void AddContent(string text, Style style, Hyperlink hyperlink)
 		{
-			this.content.Append(text);
+			this.AddContent(text, hyperlink);
 		}
 
 		public void AddContent(char ch, Style style)
