@@ -13,14 +13,42 @@ namespace Infragistics.Win.UltraWinEditors
 	{
 		private const int ButtonWidth = 16;
 
+		/// <summary>The controls whose buttons show already (a control's handle can be made more than once).</summary>
+		private static readonly System.Runtime.CompilerServices.ConditionalWeakTable<Control, object> Shown = new System.Runtime.CompilerServices.ConditionalWeakTable<Control, object>();
+
 		public static void Show(Control owner, EditorButtonsCollection left, EditorButtonsCollection right, int rightReserve)
 		{
+			object shownBefore;
+			if (Shown.TryGetValue(owner, out shownBefore))
+				return;
+			Shown.Add(owner, null);
 			int x = 0;
 			foreach (EditorButtonBase button in left)
 				x += Add(owner, button, x, false, 0);
+			int leftTaken = x;
 			x = 0;
 			for (int i = right.Count - 1; i >= 0; i--)
 				x += Add(owner, right[i], x, true, rightReserve);
+			if (leftTaken > 0)
+				KeepTextBetween(owner, leftTaken, rightReserve + x);
+		}
+
+		/// <summary>A combo's text box (Mono's combo box holds one) is kept between the left buttons and the right ones, so no text hides under them.</summary>
+		private static void KeepTextBetween(Control owner, int left, int rightTaken)
+		{
+			System.Reflection.FieldInfo field = owner is ComboBox ? typeof(ComboBox).GetField("textbox_ctrl", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic) : null;
+			Control text = field == null ? null : field.GetValue(owner) as Control;
+			if (text == null)
+				return;
+			System.EventHandler keep = (sender, e) =>
+			{
+				int right = System.Math.Min(text.Right, owner.ClientSize.Width - rightTaken);
+				if (text.Left < left || text.Right > right)
+					text.SetBounds(System.Math.Max(left, text.Left), text.Top, System.Math.Max(0, right - System.Math.Max(left, text.Left)), text.Height);
+			};
+			text.Move += keep;
+			text.Resize += keep;
+			keep(null, null);
 		}
 
 		/// <summary>Adds the button's controls at the offset from the owner's left (or right) edge; returns the width taken.</summary>
@@ -44,8 +72,9 @@ namespace Infragistics.Win.UltraWinEditors
 				if (state != null)
 					control.Text = Check(state);
 			};
-			Place(owner, control, offset, fromRight, rightReserve);
-			return ButtonWidth;
+			int width = push != null && push.Width > 0 ? push.Width : System.Math.Max(ButtonWidth, System.Math.Min(owner.ClientSize.Width / 5, TextRenderer.MeasureText(control.Text, control.Font).Width + 2));
+			Place(owner, control, offset, fromRight, rightReserve, width);
+			return width;
 		}
 
 		private static string Check(StateEditorButton state)
@@ -55,17 +84,44 @@ namespace Infragistics.Win.UltraWinEditors
 
 		private static Button Make(string text, System.Action click)
 		{
-			Button control = new Button { Text = text, TabStop = false, FlatStyle = FlatStyle.Standard, Padding = Padding.Empty, Font = new Font(FontFamily.GenericSansSerif, 6.5f) };
+			Button control = new StripButton { Text = text, TabStop = false, FlatStyle = FlatStyle.Standard, Padding = Padding.Empty, Font = new Font(FontFamily.GenericSansSerif, 6.5f) };
 			if (click != null)
 				control.Click += (sender, e) => click();
 			return control;
 		}
 
-		/// <summary>Puts the control in the owner, its full height, anchored to the edge it is counted from.</summary>
-		private static void Place(Control owner, Button control, int offset, bool fromRight, int rightReserve)
+		/// <summary>A button that draws its text centred over its whole face, so the text shows in an editor only a line high.</summary>
+		private sealed class StripButton : Button
 		{
-			int x = fromRight ? owner.ClientSize.Width - rightReserve - offset - ButtonWidth : offset;
-			control.Bounds = new Rectangle(x, 0, ButtonWidth, owner.ClientSize.Height);
+			private bool pressed;
+
+			protected override void OnMouseDown(MouseEventArgs e)
+			{
+				this.pressed = true;
+				this.Invalidate();
+				base.OnMouseDown(e);
+			}
+
+			protected override void OnMouseUp(MouseEventArgs e)
+			{
+				this.pressed = false;
+				this.Invalidate();
+				base.OnMouseUp(e);
+			}
+
+			protected override void OnPaint(PaintEventArgs e)
+			{
+				ControlPaint.DrawButton(e.Graphics, this.ClientRectangle, this.pressed ? ButtonState.Pushed : ButtonState.Normal);
+				TextRenderer.DrawText(e.Graphics, this.Text, this.Font, this.ClientRectangle, this.ForeColor,
+					TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.NoPadding | TextFormatFlags.NoClipping | TextFormatFlags.SingleLine);
+			}
+		}
+
+		/// <summary>Puts the control in the owner, its full height, anchored to the edge it is counted from.</summary>
+		private static void Place(Control owner, Button control, int offset, bool fromRight, int rightReserve, int width = ButtonWidth)
+		{
+			int x = fromRight ? owner.ClientSize.Width - rightReserve - offset - width : offset;
+			control.Bounds = new Rectangle(x, 0, width, owner.ClientSize.Height);
 			control.Anchor = AnchorStyles.Top | (fromRight ? AnchorStyles.Right : AnchorStyles.Left);
 			owner.Controls.Add(control);
 			control.BringToFront();

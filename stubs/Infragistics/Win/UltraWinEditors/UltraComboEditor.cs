@@ -394,6 +394,14 @@ namespace Infragistics.Win.UltraWinEditors
 				e.Handled = true;
 				return;
 			}
+			// Up and Down on the closed list select the previous or next item, as a click in the list does.
+			if ((e.KeyCode == Keys.Up || e.KeyCode == Keys.Down) && !e.Alt && !this.DroppedDown && this.items.Count > 0
+				&& this.CheckedListSettings.CheckBoxStyle != CheckStyle.CheckBox)
+			{
+				this.Select(Math.Max(0, Math.Min(this.items.Count - 1, this.selectedIndex + (e.KeyCode == Keys.Up ? -1 : 1))));
+				e.Handled = true;
+				return;
+			}
 			// While typing completes, refilling the list (which selects the list's item) would move the caret.
 			if (!this.autoSuggest.Active || e.KeyCode == Keys.F4 || e.Alt)
 				this.SyncList();
@@ -470,15 +478,10 @@ namespace Infragistics.Win.UltraWinEditors
 			EditorButtonsCollection.CloseDropDowns(this.ButtonsLeft, this.ButtonsRight);
 		}
 
-		private bool buttonsShown;
-
 		/// <summary>The editor buttons show on the control (the right ones before the drop-down arrow) once it is made.</summary>
 		protected override void OnHandleCreated(EventArgs e)
 		{
 			base.OnHandleCreated(e);
-			if (this.buttonsShown)
-				return;
-			this.buttonsShown = true;
 			EditorButtonStrip.Show(this, this.ButtonsLeft, this.ButtonsRight, SystemInformation.VerticalScrollBarWidth);
 		}
 

@@ -149,6 +149,13 @@ namespace Infragistics.Win.UltraWinEditors
 			}
 		}
 
+		/// <summary>The editor buttons show on the control once it is made.</summary>
+		protected override void OnHandleCreated(EventArgs e)
+		{
+			base.OnHandleCreated(e);
+			EditorButtonStrip.Show(this, this.ButtonsLeft, this.ButtonsRight, 0);
+		}
+
 		public UltraCurrencyEditor()
 		{
 			this.OwnButtons();

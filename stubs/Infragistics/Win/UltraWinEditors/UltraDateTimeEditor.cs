@@ -60,6 +60,13 @@ namespace Infragistics.Win.UltraWinEditors
 		public string MaskInput { get; set; }
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 
+		/// <summary>The editor buttons show on the control once it is made.</summary>
+		protected override void OnHandleCreated(EventArgs e)
+		{
+			base.OnHandleCreated(e);
+			EditorButtonStrip.Show(this, this.ButtonsLeft, this.ButtonsRight, SystemInformation.VerticalScrollBarWidth);
+		}
+
 		public UltraDateTimeEditor()
 		{
 			this.ButtonsLeft.Owner = this;

@@ -122,6 +122,13 @@ namespace Infragistics.Win.UltraWinEditors
 			this.ButtonsRight.Owner = this;
 		}
 
+		/// <summary>The editor buttons show on the control once it is made.</summary>
+		protected override void OnHandleCreated(EventArgs e)
+		{
+			base.OnHandleCreated(e);
+			EditorButtonStrip.Show(this, this.ButtonsLeft, this.ButtonsRight, 0);
+		}
+
 		public UltraTextEditor()
 		{
 			this.OwnButtons();

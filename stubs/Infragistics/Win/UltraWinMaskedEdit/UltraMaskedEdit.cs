@@ -120,6 +120,13 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 			}
 		}
 
+		/// <summary>The editor buttons show on the control once it is made.</summary>
+		protected override void OnHandleCreated(EventArgs e)
+		{
+			base.OnHandleCreated(e);
+			EditorButtonStrip.Show(this, this.ButtonsLeft, this.ButtonsRight, 0);
+		}
+
 		public UltraMaskedEdit()
 		{
 			this.OwnButtons();

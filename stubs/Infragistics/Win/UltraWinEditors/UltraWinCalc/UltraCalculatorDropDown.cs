@@ -98,6 +98,13 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 			}
 		}
 
+		/// <summary>The editor buttons show on the control once it is made.</summary>
+		protected override void OnHandleCreated(EventArgs e)
+		{
+			base.OnHandleCreated(e);
+			EditorButtonStrip.Show(this, this.ButtonsLeft, this.ButtonsRight, SystemInformation.VerticalScrollBarWidth);
+		}
+
 		public UltraCalculatorDropDown()
 		{
 			this.OwnButtons();
