@@ -96,18 +96,10 @@ namespace SamplesBrowser.Tests
 		[Fact]
 		public void SecondCopyStopsWhileTheFirstRuns()
 		{
-			string folder = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../Samples/bin/356_SamplesBrowser"));
-			Func<System.Diagnostics.Process> start = () => System.Diagnostics.Process.Start(new System.Diagnostics.ProcessStartInfo(Path.Combine(folder, "SamplesBrowser"), "SamplesBrowser.exe /?")
-			{
-				WorkingDirectory = folder,
-				UseShellExecute = false,
-				RedirectStandardInput = true,
-				RedirectStandardOutput = true,
-			});
-			using (System.Diagnostics.Process first = start())
+			using (System.Diagnostics.Process first = StartLauncher("SamplesBrowser.exe /?"))
 			{
 				Assert.StartsWith("SamplesBrowser", first.StandardOutput.ReadLine());
-				using (System.Diagnostics.Process second = start())
+				using (System.Diagnostics.Process second = StartLauncher("SamplesBrowser.exe /?"))
 				{
 					System.Threading.Tasks.Task<string> output = second.StandardOutput.ReadToEndAsync();
 					bool exited = second.WaitForExit(5000);
@@ -120,6 +112,41 @@ namespace SamplesBrowser.Tests
 				first.StandardInput.WriteLine();
 				Assert.True(first.WaitForExit(10000));
 			}
+		}
+
+		[Fact]
+		public void StartsWhileASampleItLaunchedRuns()
+		{
+			// Mono starts each program the browser launches with the browser's own launcher.
+			using (System.Diagnostics.Process sample = StartLauncher("../001_Infragistics/AllDayEvents.exe"))
+			using (System.Diagnostics.Process browser = StartLauncher("SamplesBrowser.exe /?"))
+			{
+				try
+				{
+					System.Threading.Tasks.Task<string> help = browser.StandardOutput.ReadLineAsync();
+					Assert.True(help.Wait(15000) && help.Result.StartsWith("SamplesBrowser"));
+					browser.StandardInput.WriteLine();
+					Assert.True(browser.WaitForExit(10000));
+				}
+				finally
+				{
+					sample.Kill();
+					if (!browser.HasExited)
+						browser.Kill();
+				}
+			}
+		}
+
+		private static System.Diagnostics.Process StartLauncher(string arguments)
+		{
+			string folder = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../Samples/bin/356_SamplesBrowser"));
+			return System.Diagnostics.Process.Start(new System.Diagnostics.ProcessStartInfo(Path.Combine(folder, "SamplesBrowser"), arguments)
+			{
+				WorkingDirectory = folder,
+				UseShellExecute = false,
+				RedirectStandardInput = true,
+				RedirectStandardOutput = true,
+			});
 		}
 
 		[Fact]
@@ -295,8 +322,12 @@ namespace SamplesBrowser.Tests
 					ErrorsDialog dialog = Application.OpenForms.OfType<ErrorsDialog>().Single();
 					UltraGrid grid = Get<UltraGrid>(dialog, "ugErrorsList");
 
-					Assert.Equal(ValidationManager.Errors.Count, grid.Rows.Count);
-					UltraGridRow missing = grid.Rows.Single(r => (SamplesBrowser.Validation.ErrorType)r.Cells["ErrorType"].Value == SamplesBrowser.Validation.ErrorType.AssemblyFileForProjectNotFound);
+					// The errors show grouped by their type (the groups collapsed); the missing project's group is expanded.
+					Assert.True(grid.Rows.IsGroupByRows);
+					System.Collections.Generic.List<UltraGridRow> errors = grid.Rows.SelectMany(g => g.ChildBands[0].Rows.Cast<UltraGridRow>()).ToList();
+					Assert.Equal(ValidationManager.Errors.Count, errors.Count);
+					UltraGridRow missing = errors.Single(r => (SamplesBrowser.Validation.ErrorType)r.Cells["ErrorType"].Value == SamplesBrowser.Validation.ErrorType.AssemblyFileForProjectNotFound);
+					missing.ParentRow.Expanded = true;
 					Assert.Contains("Missing.csproj", missing.Cells["Description"].Text);
 					Func<string, System.Drawing.Rectangle> cellRect = key => (System.Drawing.Rectangle)typeof(UltraGrid).GetMethod("GetCellRect", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(grid, new object[] { missing.Cells[key] });
 
