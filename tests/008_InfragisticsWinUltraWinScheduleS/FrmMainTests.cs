@@ -172,9 +172,13 @@ namespace InfragisticsWinUltraWinScheduleS008.Tests
             ReadOnlyAppointmentsCollection dragged = this.FirstAppointments(3);
             var data = new DataObject(new AppointmentsDraggingEventArgs(dragged, AppointmentDragPhase.Beginning, true));
             var drop = new DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.None);
+            bool repainted = false;
+            list.Invalidated += (s, e) => repainted = true;
 
             typeof(Control).GetMethod("OnDragDrop", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(list, new object[] { drop });
 
+            // The list is repainted with the dropped appointments at once.
+            Assert.True(repainted);
             Assert.Equal(3, list.Items.Count);
             Assert.Same(dragged[2], list.Items[2].Tag);
             Assert.Equal(dragged[0].Subject, list.Items[0].Value);

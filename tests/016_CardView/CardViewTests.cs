@@ -101,6 +101,71 @@ namespace CardView.Tests
             Assert.Equal(CardScrollbars.None, band.CardSettings.CardScrollbars);
         }
 
+        private void Press(Rectangle bounds)
+        {
+            typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.Grid, new object[] { new MouseEventArgs(MouseButtons.Left, 1, bounds.X + 5, bounds.Y + 5, 0) });
+            typeof(Control).GetMethod("OnMouseUp", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.Grid, new object[] { new MouseEventArgs(MouseButtons.Left, 1, bounds.X + 5, bounds.Y + 5, 0) });
+        }
+
+        [Fact]
+        public void Categories_ShowAsCardsOfTheSetWidth_AndAClickOnACardActivatesItsRow()
+        {
+            Rectangle[] cards = this.Grid.Rows.Select(r => r.GetUIElement().Rect).ToArray();
+            Assert.All(cards, c => Assert.Equal(140, c.Width));
+            Assert.All(cards, c => Assert.Equal(1, cards.Count(o => o.IntersectsWith(c))));
+            this.Press(cards[4]);
+            Assert.Same(this.Grid.Rows[4], this.Grid.ActiveRow);
+        }
+
+        [Fact]
+        public void ClickingAValueOnACard_EditsTheCell()
+        {
+            UltraGridCell cell = this.Grid.Rows[2].Cells["CategoryName"];
+            this.Press(cell.GetUIElement(null, null).Rect);
+            this.Grid.Controls.OfType<TextBox>().Single().Text = "Sauces";
+            this.Grid.PerformAction(UltraGridAction.ExitEditMode);
+            Assert.Equal("Sauces", cell.Value);
+            Assert.Same(this.Grid.Rows[2], this.Grid.ActiveRow);
+        }
+
+        [Fact]
+        public void CompressedStyle_ShowsCaptionsOnly_UntilACardsButtonExpandsIt()
+        {
+            UltraGridRow row = this.Grid.Rows[0];
+            int expanded = row.GetUIElement().Rect.Height;
+            this.Find<UltraComboEditor>("cmbCardSettings").SelectedIndex = 0;
+            Rectangle card = row.GetUIElement().Rect;
+            Assert.True(card.Height < expanded / 2);
+            this.Press(new Rectangle(card.Right - this.Grid.Font.Height - 4, card.Y + 1, 0, 0));
+            Assert.False(row.IsCardCompressed);
+            Assert.Equal(expanded, row.GetUIElement().Rect.Height);
+        }
+
+        [Fact]
+        public void CardScrolling_KeepsTheCardsInTheGridsHeight_AndScrollsThemSideways()
+        {
+            this.form.Size = new Size(700, 420);
+            Application.DoEvents();
+            RowsCollection rows = this.Grid.Rows;
+            Assert.All(rows, r => Assert.NotNull(r.GetUIElement()));
+            this.Find<UltraCheckEditor>("chkCardScrolling").Checked = true;
+            Assert.All(rows, r => Assert.True(r.GetUIElement() == null || r.GetUIElement().Rect.Bottom <= this.Grid.ClientSize.Height));
+            Assert.Null(rows[7].GetUIElement());
+            this.Grid.ActiveRow = rows[7];
+            Assert.NotNull(rows[7].GetUIElement());
+            Assert.Null(rows[0].GetUIElement());
+        }
+
+        [Fact]
+        public void DraggingALabelsRightEdge_SizesTheLabelsOfEveryCard()
+        {
+            Rectangle value = this.Grid.Rows[0].Cells["CategoryName"].GetUIElement(null, null).Rect;
+            foreach (string handler in new[] { "OnMouseDown", "OnMouseMove", "OnMouseUp" })
+                typeof(Control).GetMethod(handler, BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.Grid, new object[] { new MouseEventArgs(MouseButtons.Left, 1, handler == "OnMouseDown" ? value.X : value.X + 30, value.Y + 5, 0) });
+            Assert.Equal(115, this.Grid.DisplayLayout.Bands[0].CardSettings.LabelWidth);
+            Assert.Equal(value.Width - 30, this.Grid.Rows[5].Cells["CategoryName"].GetUIElement(null, null).Rect.Width);
+        }
+
         [Fact]
         public void StyleLibraryCombo_AppliesTheSampleBrowserLibrary_AndNoneClearsIt()
         {
@@ -138,3 +203,4 @@ namespace CardView.Tests
         }
     }
 }
+

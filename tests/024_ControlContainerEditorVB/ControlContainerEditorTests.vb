@@ -119,6 +119,8 @@ Public Class MainFormTests
                 Dim grid = Find(Of UltraGrid)(f, "ultraGrid1")
                 Dim name = Bounds(grid, "GetCellRect", grid.Rows(3).Cells("Name")).Width
                 Assert.InRange(name, TextRenderer.MeasureText("Jessica", grid.Font).Width, grid.ClientSize.Width \ 3)
+                ' Rows sized to content are as high as the grades grid's caption and grade lines.
+                Assert.True(Bounds(grid, "GetRowRect", grid.Rows(0)).Height >= 2 * (grid.Font.Height + 6))
             End Sub)
     End Sub
 

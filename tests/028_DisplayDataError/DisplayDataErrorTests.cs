@@ -153,6 +153,19 @@ namespace DisplayDataError.Tests
 
             Assert.Equal(string.Empty, cell.Row.DataErrorInfo.GetColumnError("Processor"));
         }
+
+        [Fact]
+        public void TypingInTheAvailableCell_CompletesFromItsComboEditor()
+        {
+            this.ActivateCell(2, "Available");
+            this.Grid.PerformAction(UltraGridAction.EnterEditMode);
+            ComboBox cell = this.Grid.Controls.OfType<ComboBox>().Single();
+            cell.Text = string.Empty;
+            typeof(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic | BindingFlags.Instance).Invoke(cell, new object[] { new KeyPressEventArgs('n') });
+            Assert.Equal("No", cell.Text);
+            this.Grid.PerformAction(UltraGridAction.ExitEditMode);
+            Assert.Equal("No", this.Grid.Rows[2].Cells["Available"].Value);
+        }
     }
 
     public class ProgramTests

@@ -142,8 +142,8 @@ Public Class MainTests
     <Fact>
     Public Sub FlowLaysItsTextInColumnsAndRows()
         Dim starts = TextStarts(Press("Flow_Click"))
-        Dim first = Function(n As String) starts.First(Function(t) t.Key.StartsWith(n & ". Lorem")).Value
-        Dim last = Function(n As String) starts.Last(Function(t) t.Key.StartsWith(n & ". Lorem")).Value
+        Dim first = Function(n As String) starts.First(Function(t) t.Key = n & ". ").Value
+        Dim last = Function(n As String) starts.Last(Function(t) t.Key = n & ". ").Value
         ' By columns: the left column (40%) goes on in the right one.
         Assert.True(first("6") > first("1") + 150, first("6") & " / " & first("1"))
         ' By rows: three paragraphs of 30% side by side, the fourth starts the next row.
@@ -151,10 +151,30 @@ Public Class MainTests
         Assert.Equal(last("1"), last("4"), 1)
     End Sub
 
+    ''' <summary>Each text written on the first page with its fill colour (rg) and font size (Tf), and "underlined" where a rectangle follows it.</summary>
+    Private Shared Function TextStyles(ByVal file As String) As Dictionary(Of String, String)
+        Dim result As New Dictionary(Of String, String)
+        Using document As PdfDocument = PdfReader.Open(file, PdfDocumentOpenMode.Import)
+            Dim color As String = "", size As String = "", last As String = Nothing
+            For Each op As COperator In ContentReader.ReadContent(document.Pages(0)).OfType(Of COperator)()
+                If op.OpCode.Name = "rg" Then color = String.Join(" ", op.Operands.Select(Function(o) o.ToString()))
+                If op.OpCode.Name = "Tf" Then size = op.Operands(1).ToString()
+                If op.OpCode.Name = "BT" Then last = Nothing
+                If op.OpCode.Name = "Tj" Then last = DirectCast(op.Operands(0), CString).Value : result(last) = color & " " & size
+                If op.OpCode.Name = "re" AndAlso last IsNot Nothing Then result(last) &= " underlined" : last = Nothing
+            Next
+        End Using
+        Return result
+    End Function
+
     <Fact>
     Public Sub InvoiceLinksLabelledAddresses()
         Dim file As String = Press("Invoice_Click")
-        Assert.Contains("Web: www.myCompany.com", Texts(file))
+        ' The addresses are written in the style they are added with (dark blue, 10 pt, underlined), the label in the text's.
+        Dim styles = TextStyles(file)
+        Assert.Equal("0 0 0.545 10 underlined", styles("www.myCompany.com"))
+        Assert.Equal("0 0 0.545 10 underlined", styles("name@myCustomer.com"))
+        Assert.Equal("0 0 0 12", styles("Web: "))
         Using document As PdfDocument = PdfReader.Open(file, PdfDocumentOpenMode.Import)
             Dim links = document.Pages(0).Annotations.Cast(Of PdfSharp.Pdf.Annotations.PdfAnnotation)().Select(Function(a) a.Elements.GetDictionary("/A").Elements.GetString("/URI")).ToList()
             Assert.Equal({"http://www.myCompany.com", "mailto:sales@myCompany.com", "mailto:name@myCustomer.com"}, links)

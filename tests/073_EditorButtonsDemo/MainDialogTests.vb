@@ -106,7 +106,7 @@ Public Class MainDialogTests
     Public Sub DateEditor_CalendarDropDown_PutsThePickedDayIntoTheEditor()
         Dim editor = dialog.ultraDateTimeEditor1
         editor.Value = New Date(2024, 3, 5)
-        Assert.False(editor.DropDown())
+        Raise(editor, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, editor.ClientSize.Width - 5, 5, 0))
         Dim calendarButton = DirectCast(editor.ButtonsRight("DropDownCalendar"), DropDownEditorButton)
         Assert.True(calendarButton.IsDroppedDown)
         Assert.Equal(New Date(2024, 3, 5), dialog.ultraCalendarInfo1.ActiveDay.Date)
@@ -148,13 +148,14 @@ Public Class MainDialogTests
         Dim calculatorButton = editor.ButtonsRight.OfType(Of DropDownEditorButton)().Single()
         calculatorButton.DropDown()
         Assert.Equal("12.5", dialog.ultraCalculator1.Text.Replace(",", "."))
-        dialog.ultraCalculator1.Text = "40"
-        Dim raise = GetType(UltraWinCalc.UltraCalculator).GetMethod("OnAfterButtonClicked", BindingFlags.Instance Or BindingFlags.NonPublic)
-        raise.Invoke(dialog.ultraCalculator1, {New UltraWinCalc.CalculatorButtonEventArgs(New UltraWinCalc.CalculatorButton(0) With {.Key = "+"})})
+        Assert.Equal(editor.Bottom, dialog.ultraCalculator1.Top)
+        Dim press = Sub(key As String) Raise(dialog.ultraCalculator1.Controls.OfType(Of Button)().Single(Function(b) b.Text = key), "OnClick", EventArgs.Empty)
+        press("*")
+        press("2")
         Assert.True(calculatorButton.IsDroppedDown)
-        raise.Invoke(dialog.ultraCalculator1, {New UltraWinCalc.CalculatorButtonEventArgs(New UltraWinCalc.CalculatorButton(0) With {.Key = "="})})
+        press("=")
         Assert.False(calculatorButton.IsDroppedDown)
-        Assert.Equal(40D, editor.Value)
+        Assert.Equal(25D, editor.Value)
         DirectCast(editor.ButtonsLeft(0), EditorButton).PerformClick()
         Assert.Equal(0D, editor.Value)
     End Sub
@@ -210,6 +211,55 @@ Public Class MainDialogTests
         editor.Select(0, 6)
         shown.Single(Function(b) b.Text = "Cut").PerformClick()
         Assert.Equal("beta", editor.Text)
+    End Sub
+
+    <Fact>
+    Public Sub TextEditor_TextStartsRightOfTheUndoButton()
+        Dim editor = dialog.ultraTextEditor1
+        Dim undo = editor.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Undo")
+        Assert.True(editor.GetPositionFromCharIndex(0).X >= undo.Right)
+    End Sub
+
+    <Fact>
+    Public Sub DateEditor_NullButton_LeavesItsTextEmpty_AndTodayShowsRightOfTheButton()
+        Dim editor = dialog.ultraDateTimeEditor1
+        dialog.ultraTabControl2.SelectedTab = dialog.ultraTabControl2.Tabs(2)
+        Dim nullValue = DirectCast(editor.ButtonsLeft("NullValue"), StateEditorButton)
+        Dim inked = Function() As Boolean
+                        Using face As New Bitmap(editor.Width, editor.Height)
+                            editor.DrawToBitmap(face, New Rectangle(Point.Empty, editor.Size))
+                            Dim left = editor.Controls.OfType(Of Button)().Min(Function(b) b.Right)
+                            For x = left + 1 To left + 40
+                                If face.GetPixel(x, editor.Height \ 2).GetBrightness() < 0.3 Then Return True
+                            Next
+                            Return False
+                        End Using
+                    End Function
+        nullValue.Checked = False
+        nullValue.PerformClick()
+        Assert.False(inked())
+        nullValue.PerformClick()
+        Assert.True(inked())
+    End Sub
+
+    <Fact>
+    Public Sub StatusBar_ShowsTheKindOfButtonUnderTheMouse()
+        Dim cut = dialog.ultraTextEditor1.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Cut")
+        Raise(cut, "OnMouseEnter", EventArgs.Empty)
+        Assert.Equal("EditorButton", dialog.ultraStatusBar1.Panels("ButtonType").Text)
+        Raise(cut, "OnMouseLeave", EventArgs.Empty)
+        Assert.Equal(String.Empty, dialog.ultraStatusBar1.Panels("ButtonType").Text)
+        dialog.ultraStatusBar1.Refresh()
+        Assert.True(dialog.chkThemedEditors.Left > dialog.ultraStatusBar1.Width \ 3)
+    End Sub
+
+    <Fact>
+    Public Sub NumericEditor_ShowsPlusAndMinus_AndTheShownPlusStepsTheValue()
+        Dim editor = dialog.ultraNumericEditor1
+        Dim h = editor.Handle
+        editor.Value = 3
+        Raise(editor.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Plus"), "OnClick", EventArgs.Empty)
+        Assert.Equal(4D, Convert.ToDecimal(editor.Value))
     End Sub
 
     <Fact>

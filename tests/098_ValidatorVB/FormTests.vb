@@ -114,4 +114,22 @@ Public Class FormTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub GridCellBelowTheEditorsCondition_IsReported_AndKeepsItsValue()
+        Run(Sub(form, validator, errors)
+                Dim tabs = Field(Of Infragistics.Win.UltraWinTabControl.UltraTabControl)(form, "ultraTabControl1")
+                tabs.SelectedTab = tabs.Tabs(1)
+                Application.DoEvents()
+                Dim grid = Field(Of Infragistics.Win.UltraWinGrid.UltraGrid)(form, "ultraGrid1")
+                Dim cell = grid.Rows(2).Cells(0)
+                Dim before = cell.Value
+                grid.ActiveCell = cell
+                grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+                grid.Controls.OfType(Of TextBox)().Single().Text = "3"
+                grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
+                Assert.Same(Field(Of UltraNumericEditor)(form, "uneIntegerGreaterThan10"), errors.Single().Control)
+                Assert.Equal(before, cell.Value)
+            End Sub)
+    End Sub
+
 End Class

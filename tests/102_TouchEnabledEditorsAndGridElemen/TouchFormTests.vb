@@ -81,9 +81,14 @@ Public Class TouchFormTests
             Assert.Equal(1, Find(Of UltraTextEditor)(form, "ultraTextEditor").ButtonsRight.Count)
             Assert.Equal(1, Find(Of UltraCombo)(form, "ultraCombo").ButtonsRight.Count)
             Assert.Equal(1, Find(Of UltraMaskedEdit)(form, "ultraMaskedEdit").ButtonsLeft.Count)
+            Dim text = Find(Of UltraTextEditor)(form, "ultraTextEditor")
+            Dim shown = text.Controls.OfType(Of Button)().OrderBy(Function(b) b.Left).ToList()
+            Assert.Equal(2, shown.Count)
+            Assert.True(text.GetPositionFromCharIndex(0).X >= shown(0).Right)
             Toggle(form, "ultraCheckEditor_AddButtonRightLeft")
             Assert.Equal(0, Find(Of UltraTextEditor)(form, "ultraTextEditor").ButtonsLeft.Count)
             Assert.Equal(0, Find(Of UltraMaskedEdit)(form, "ultraMaskedEdit").ButtonsRight.Count)
+            Assert.Empty(text.Controls.OfType(Of Button)())
         End Using
     End Sub
 

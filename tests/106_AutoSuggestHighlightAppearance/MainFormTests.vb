@@ -68,4 +68,22 @@ Public Class MainFormTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub TypingInALabelCell_SuggestsTheDaysThatContainTheText()
+        Run(Sub(form, list)
+                Dim grid = form.UltraGrid1
+                grid.Focus()
+                grid.ActiveCell = grid.Rows(1).Cells("Label")
+                grid.PerformAction(UltraGridAction.EnterEditMode)
+                Dim cell = grid.Controls.OfType(Of ComboBox)().Single()
+                cell.Text = String.Empty
+                Dim onKeyPress = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                For Each c As Char In "es"
+                    onKeyPress.Invoke(cell, New Object() {New KeyPressEventArgs(c)})
+                Next
+                Dim suggestions = form.Controls.OfType(Of ListBox)().Single(Function(l) l.Visible)
+                Assert.Equal(New Object() {"Tuesday", "Wednesday"}, suggestions.Items.Cast(Of Object)().ToArray())
+            End Sub)
+    End Sub
+
 End Class

@@ -119,5 +119,29 @@ namespace AutoSuggestWithHighlight.Tests
             Assert.Equal(Color.Red, this.List.AutoSuggestHighlightAppearance.ForeColor);
             Assert.Equal(Color.Yellow, this.List.AutoSuggestHighlightAppearance.BackColor);
         }
+
+        [Fact]
+        public void TypingInTheGridsLabelCell_SuggestsTheMonthsThatContainTheText_AndAPickShowsItsMonth()
+        {
+            UltraGrid grid = this.Find<UltraGrid>("ultraGrid1");
+            this.Find<UltraOptionSet>("optionAutoComplete").CheckedIndex = 3;
+            grid.Focus();
+            grid.ActiveCell = grid.Rows.TemplateAddRow.Cells["Label"];
+            grid.PerformAction(UltraGridAction.EnterEditMode);
+            ComboBox cell = grid.Controls.OfType<ComboBox>().Single();
+            foreach (char c in "ber")
+                typeof(Control).GetMethod("OnKeyPress", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(cell, new object[] { new KeyPressEventArgs(c) });
+            Assert.Equal("ber", cell.Text);
+            ListBox suggestions = this.form.Controls.OfType<ListBox>().Single(l => l.Visible);
+            Assert.Equal(new[] { "September", "October", "November", "December" }, suggestions.Items.Cast<string>());
+
+            // Down and Enter pick September; the text column keeps its month number and shows the month.
+            System.Reflection.MethodInfo processCmdKey = typeof(UltraGrid).GetMethod("ProcessCmdKey", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance);
+            processCmdKey.Invoke(grid, new object[] { new Message(), Keys.Down });
+            processCmdKey.Invoke(grid, new object[] { new Message(), Keys.Enter });
+            grid.PerformAction(UltraGridAction.ExitEditMode);
+            Assert.Equal("9", grid.Rows[0].Cells["Label"].Value);
+            Assert.Equal("September", grid.Rows[0].Cells["Label"].Text);
+        }
     }
 }

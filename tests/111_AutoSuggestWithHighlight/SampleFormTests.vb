@@ -84,4 +84,22 @@ Public Class SampleFormTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub TypingInTheGridsLabelCell_SuggestsTheMonthsThatContainTheText()
+        Run(Sub(form, label, list)
+                Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
+                grid.Focus()
+                grid.ActiveCell = grid.Rows.TemplateAddRow.Cells("Label")
+                grid.PerformAction(UltraGridAction.EnterEditMode)
+                Dim cell = grid.Controls.OfType(Of ComboBox)().Single()
+                Dim onKeyPress = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                For Each c As Char In "mb"
+                    onKeyPress.Invoke(cell, New Object() {New KeyPressEventArgs(c)})
+                Next
+                Assert.Equal("mb", cell.Text, ignoreCase:=True)
+                Dim suggestions = form.Controls.OfType(Of ListBox)().Single(Function(l) l.Visible)
+                Assert.Equal(New Object() {"September", "November", "December"}, suggestions.Items.Cast(Of Object)().ToArray())
+            End Sub)
+    End Sub
+
 End Class

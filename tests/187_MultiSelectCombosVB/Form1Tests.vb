@@ -91,4 +91,34 @@ Public Class Form1Tests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Combo_ShowsItsCheckedItemsJoinedByTheListSeparator()
+        Run(Sub(form)
+                Dim combo = Find(Of UltraCombo)(form, "ultraCombo")
+                Find(Of UltraTextEditor)(form, "txtComboListSeparator").Value = "; "
+                Dim clist As ICheckedItemList = combo
+                clist.SetCheckState(0, CheckState.Checked)
+                clist.SetCheckState(2, CheckState.Checked)
+                Assert.Equal("Golly; Darn", combo.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Editor_F4DropsACheckListWhoseClicksCheckThenMakeIndeterminate()
+        Run(Sub(form)
+                Dim editor = Find(Of UltraComboEditor)(form, "ultraComboEditor")
+                Find(Of UltraComboEditor)(form, "cmbComboEditorCheckBoxStyle").Value = CheckStyle.TriStateCheck
+                Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+                GetType(Control).GetMethod("OnKeyDown", flags).Invoke(editor, New Object() {New KeyEventArgs(Keys.F4)})
+                Dim list = DirectCast(GetType(UltraComboEditor).GetField("checkList", flags).GetValue(editor), ContextMenuStrip)
+                list.Items(1).PerformClick()
+                list.Items(3).PerformClick()
+                list.Items(1).PerformClick()
+                Assert.Equal(CheckState.Indeterminate, DirectCast(list.Items(1), ToolStripMenuItem).CheckState)
+                Assert.Equal(editor.Items(3).DisplayText, editor.Text)
+                Assert.Equal(New String() {editor.Items(1).DisplayText}, Texts(Find(Of UltraListView)(form, "lstComboEditorIndeterminateItems")))
+                list.Close()
+            End Sub)
+    End Sub
+
 End Class

@@ -86,4 +86,34 @@ Public Class FrmAutoCompleteModeTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub TypingInTheGridsFruitCell_AppendsAndSuggests_AndTheRowStoresThePickedCode()
+        Dim form As New frmAutoCompleteMode()
+        Try
+            form.Show()
+            Dim grid = Find(Of Infragistics.Win.UltraWinGrid.UltraGrid)(form, "ultraGrid1")
+            grid.Focus()
+            grid.ActiveCell = grid.Rows.TemplateAddRow.Cells("Fruit")
+            Type(grid, "b")
+            Dim cell = grid.Controls.OfType(Of ComboBox)().Single()
+            Type(cell, "l")
+            Assert.Equal("Blackberry", cell.Text)
+            Assert.Equal("ackberry", cell.SelectedText)
+            Dim suggestions = form.Controls.OfType(Of ListBox)().Single(Function(l) l.Visible)
+            Assert.Equal(New Object() {"Blackberry", "Blueberry"}, suggestions.Items.Cast(Of Object)().ToArray())
+
+            ' Down twice and Enter pick the second suggestion; leaving the cell adds the row with its code.
+            Dim processCmdKey = GetType(Infragistics.Win.UltraWinGrid.UltraGrid).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            processCmdKey.Invoke(grid, New Object() {New Message(), Keys.Down})
+            processCmdKey.Invoke(grid, New Object() {New Message(), Keys.Down})
+            processCmdKey.Invoke(grid, New Object() {New Message(), Keys.Enter})
+            Assert.Equal("Blueberry", cell.Text)
+            grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
+            Assert.Equal("B2", grid.Rows(0).Cells("Fruit").Value)
+            Assert.Equal("Blueberry", grid.Rows(0).Cells("Fruit").Text)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -68,9 +68,12 @@ Public Class SampleFormTests
             check.Checked = True
             Assert.All(ButtonCounts(form, "ButtonsLeft"), Sub(n) Assert.Equal(1, n))
             Assert.All(ButtonCounts(form, "ButtonsRight"), Sub(n) Assert.Equal(1, n))
+            Dim dateEditor = Find(Of UltraDateTimeEditor)(form, "ultraDateTimeEditor")
+            Assert.Equal(2, dateEditor.Controls.OfType(Of Button)().Count())
             check.Checked = False
             Assert.All(ButtonCounts(form, "ButtonsLeft"), Sub(n) Assert.Equal(0, n))
             Assert.All(ButtonCounts(form, "ButtonsRight"), Sub(n) Assert.Equal(0, n))
+            Assert.Empty(dateEditor.Controls.OfType(Of Button)())
         Finally
             form.Close()
         End Try

@@ -285,6 +285,28 @@ Public Class FormTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub CalendarCombo_DeleteEmptiesIt_AndItShowsTheNullDateLabel()
+        Run(Sub(form)
+                Dim combo = form.UltraCalendarCombo1
+                Dim inked = Function() As Boolean
+                                Using face As New Bitmap(combo.Width, combo.Height)
+                                    combo.DrawToBitmap(face, New Rectangle(Point.Empty, combo.Size))
+                                    For x = 4 To 60
+                                        If face.GetPixel(x, combo.Height \ 2).GetBrightness() < 0.3 Then Return True
+                                    Next
+                                    Return False
+                                End Using
+                            End Function
+                Assert.True(inked())
+                Raise(combo, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                Assert.Null(combo.Value)
+                Assert.False(inked())
+                form.txtNullDateLabel.Text = "(none)"
+                Assert.True(inked())
+            End Sub)
+    End Sub
+
 End Class
 
 Public Class PropFormTests

@@ -1,4 +1,5 @@
 using System;
+using System.Drawing;
 using System.Linq;
 using System.Windows.Forms;
 using Infragistics.Win.Misc;
@@ -42,7 +43,12 @@ namespace GroupByBreakTests
         [Fact]
         public void Load_BindsTheCountriesGroupedByName_AndSetsTheIndentations()
         {
-            Assert.Equal(22, this.Find<UltraGrid>("ultraGrid1").Rows.Count);
+            UltraGrid grid = this.Find<UltraGrid>("ultraGrid1");
+            Assert.Equal(22, grid.Rows.Count);
+            Assert.True(grid.Rows.IsGroupByRows);
+            Assert.Equal("CountryName : Argentina (1 item)", grid.Rows[0].Description);
+            Assert.True(grid.Rows.All(r => r.IsGroupByRow && r.Expanded));
+            Assert.Equal("Buenos Aires", grid.Rows[0].GetChild(ChildRow.First).Cells["Capital"].Text);
             Assert.Equal("CountryName", this.Band.SortedColumns[0].Key);
             Assert.True(this.Band.SortedColumns[0].IsGroupByColumn);
             Assert.Equal(Enum.GetNames(typeof(GroupByMode)).Length, this.Find<UltraCombo>("cmbGroupByMode").Rows.Count);
@@ -52,11 +58,65 @@ namespace GroupByBreakTests
         }
 
         [Fact]
-        public void ChoosingAMode_SetsItOnTheGroupedColumn()
+        public void ChoosingFirstCharacter_GroupsTheCountriesByTheirFirstLetter()
         {
             UltraCombo combo = this.Find<UltraCombo>("cmbGroupByMode");
             combo.SelectedRow = combo.Rows.Single(row => (string)row.ListObject == "FirstCharacter");
             Assert.Equal(GroupByMode.FirstCharacter, this.Band.SortedColumns[0].GroupByMode);
+            RowsCollection rows = this.Find<UltraGrid>("ultraGrid1").Rows;
+            Assert.Equal(14, rows.Count);
+            Assert.Equal("CountryName : N (3 items)", rows[10].Description);
+            Assert.Equal(new[] { "New Zealand", "Nigeria", "Norway" }, Names(rows[10]));
+        }
+
+        [Fact]
+        public void DraggingAHeaderIntoTheGroupByBox_GroupsEachGroupByItToo_AndDraggingItsButtonOutUngroups()
+        {
+            UltraGrid grid = this.Find<UltraGrid>("ultraGrid1");
+            Drag(grid, this.Band.Columns["Continent"].Header.GetUIElement().Rect, new System.Drawing.Point(300, 5));
+            Assert.Equal(new[] { "CountryName", "Continent" }, this.Band.SortedColumns.Select(c => c.Key).ToArray());
+            UltraGridRow inner = grid.Rows[0].GetChild(ChildRow.First);
+            Assert.True(inner.IsGroupByRow);
+            Assert.Equal("Continent : South America (1 item)", inner.Description);
+            inner.Expanded = true;
+            Assert.Equal("Argentina", inner.GetChild(ChildRow.First).Cells["CountryName"].Text);
+            // The box's buttons: CountryName, then Continent.
+            int x = 6 + System.Windows.Forms.TextRenderer.MeasureText("CountryName", grid.Font).Width + 22 + 10;
+            Drag(grid, new System.Drawing.Rectangle(x, BoxMiddle(grid) - 1, 2, 2), new System.Drawing.Point(300, grid.Height - 5));
+            Assert.Equal(new[] { "CountryName" }, this.Band.SortedColumns.Select(c => c.Key).ToArray());
+            Assert.False(grid.Rows[0].GetChild(ChildRow.First).IsGroupByRow);
+        }
+
+        [Fact]
+        public void ClickingTheGroupByButton_TurnsTheGroupsRound_AndTheIndicatorCollapsesAGroup()
+        {
+            UltraGrid grid = this.Find<UltraGrid>("ultraGrid1");
+            Drag(grid, new System.Drawing.Rectangle(10, BoxMiddle(grid) - 1, 2, 2), new System.Drawing.Point(11, BoxMiddle(grid)));
+            Assert.Equal("CountryName : United States (1 item)", grid.Rows[0].Description);
+            Rectangle line = grid.Rows[0].GetUIElement().Rect;
+            Drag(grid, new Rectangle(line.X + 5, line.Y, 2, line.Height), new System.Drawing.Point(line.X + 6, line.Y + line.Height / 2));
+            Assert.False(grid.Rows[0].Expanded);
+        }
+
+        /// <summary>The middle of the group-by box (two lines high) at the grid's top, where its buttons are.</summary>
+        private static int BoxMiddle(UltraGrid grid)
+        {
+            return grid.Font.Height + 6;
+        }
+
+        private static string[] Names(UltraGridRow group)
+        {
+            return group.ChildBands.Cast<UltraGridChildBand>().SelectMany(b => b.Rows.Cast<UltraGridRow>()).Select(r => r.Cells["CountryName"].Text).ToArray();
+        }
+
+        /// <summary>A left press in the middle of the bounds, a move to the point and a release there, as the mouse gives them.</summary>
+        private static void Drag(UltraGrid grid, Rectangle from, System.Drawing.Point to)
+        {
+            System.Reflection.BindingFlags instance = System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic;
+            System.Drawing.Point start = new System.Drawing.Point(from.X + from.Width / 2, from.Y + from.Height / 2);
+            typeof(Control).GetMethod("OnMouseDown", instance).Invoke(grid, new object[] { new MouseEventArgs(MouseButtons.Left, 1, start.X, start.Y, 0) });
+            typeof(Control).GetMethod("OnMouseMove", instance).Invoke(grid, new object[] { new MouseEventArgs(MouseButtons.Left, 0, to.X, to.Y, 0) });
+            typeof(Control).GetMethod("OnMouseUp", instance).Invoke(grid, new object[] { new MouseEventArgs(MouseButtons.Left, 1, to.X, to.Y, 0) });
         }
 
         [Fact]

@@ -151,7 +151,10 @@ namespace FeatureBrowser.Tests
             Assert.True(combo.IsDroppedDown);
             Assert.Equal(1, combo.Rows.Count);
 
-            combo.SelectedRow = combo.Rows[0];
+            // The down key picks the first row of the list that dropped down under the box.
+            typeof(Control).GetMethod("OnKeyDown", Any).Invoke(combo, new object[] { new KeyEventArgs(Keys.Down) });
+            Assert.Same(combo.Rows[0], combo.SelectedRow);
+            Assert.Contains(this.form.Controls.OfType<ListBox>(), l => l.Visible && l.Items.Count == 1);
             typeof(Control).GetMethod("OnKeyDown", Any).Invoke(combo, new object[] { new KeyEventArgs(Keys.Return) });
             Assert.True(this.Explorer.Groups[1].Selected);
             Assert.True(this.TreeOf(1).Nodes[0].Nodes[0].Selected);

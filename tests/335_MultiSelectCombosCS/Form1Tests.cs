@@ -3,6 +3,7 @@ using System.Collections;
 using System.Data;
 using System.Drawing;
 using System.Linq;
+using System.Reflection;
 using System.Windows.Forms;
 using Infragistics.Win;
 using Infragistics.Win.Misc;
@@ -91,6 +92,27 @@ namespace MultiSelectCombosCS.Tests
                 Assert.Equal(editor.Items.Count - 1, selected.Items.Count);
                 Find<UltraButton>(form, "btnUncheckAllComboEditor").PerformClick();
                 Assert.Equal(0, selected.Items.Count);
+            });
+        }
+
+        [Fact]
+        public void Editor_ItsListShowsACheckBoxByEachItemAndItsTextJoinsTheCheckedItems()
+        {
+            Run(form =>
+            {
+                UltraComboEditor editor = Find<UltraComboEditor>(form, "ultraComboEditor");
+                Find<UltraComboEditor>(form, "cmbComboEditorCheckBoxStyle").Value = CheckStyle.CheckBox;
+                Find<UltraTextEditor>(form, "txtComboEditorListSeparator").Value = "/";
+                typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(editor, new object[] { new MouseEventArgs(MouseButtons.Left, 1, editor.Width - 5, 5, 0) });
+                ContextMenuStrip list = (ContextMenuStrip)typeof(UltraComboEditor).GetField("checkList", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(editor);
+                Assert.Equal(editor.Items.Count, list.Items.Count);
+                list.Items[0].PerformClick();
+                list.Items[2].PerformClick();
+                Assert.Equal(CheckState.Checked, ((ToolStripMenuItem)list.Items[2]).CheckState);
+                Assert.Equal(CheckState.Unchecked, ((ToolStripMenuItem)list.Items[1]).CheckState);
+                Assert.Equal(editor.Items[0].DisplayText + "/" + editor.Items[2].DisplayText, editor.Text);
+                Assert.Equal(new[] { editor.Items[0].DisplayText, editor.Items[2].DisplayText }, Texts(Find<UltraListView>(form, "lstComboEditorSelectedItems")));
+                list.Close();
             });
         }
 

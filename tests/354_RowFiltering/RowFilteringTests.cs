@@ -36,6 +36,17 @@ public class RowFilteringTests : IDisposable
 
     private UltraGrid Grid { get { return Field<UltraGrid>("ultraGrid1"); } }
 
+    /// <summary>Clicks the item of the filter drop-down's list; returns the list's texts.</summary>
+    private string[] PickFromFilterDropDown(string text)
+    {
+        ContextMenuStrip dropDown = (ContextMenuStrip)typeof(UltraGrid).GetField("filterDropDown", Instance).GetValue(Grid);
+        ListBox list = (ListBox)((ToolStripControlHost)dropDown.Items[0]).Control;
+        string[] texts = list.Items.Cast<ValueListItem>().Select(i => i.DisplayText).ToArray();
+        list.SelectedIndex = Array.IndexOf(texts, text);
+        typeof(Control).GetMethod("OnClick", Instance).Invoke(list, new object[] { EventArgs.Empty });
+        return texts;
+    }
+
     [Fact]
     public void Load_BindsCategoriesWithTheirProducts_AndStartsOnRowsAndCells()
     {
@@ -54,10 +65,66 @@ public class RowFilteringTests : IDisposable
     {
         System.Drawing.Rectangle header = Grid.DisplayLayout.Bands[0].Columns["CategoryName"].Header.GetUIElement().Rect;
         typeof(Control).GetMethod("OnMouseDown", Instance).Invoke(Grid, new object[] { new MouseEventArgs(MouseButtons.Left, 1, header.Right - 8, header.Y + header.Height / 2, 0) });
-        ContextMenuStrip dropDown = (ContextMenuStrip)typeof(UltraGrid).GetField("filterDropDown", Instance).GetValue(Grid);
-        dropDown.Items.Cast<ToolStripItem>().Single(i => i.Text == "Seafood").PerformClick();
-        dropDown.Close();
+        PickFromFilterDropDown("Seafood");
         Assert.Equal(new[] { "Seafood" }, Grid.Rows.Where(r => !r.HiddenResolved).Select(r => r.Cells["CategoryName"].Text).ToArray());
+    }
+
+    private void PressAt(System.Drawing.Point point)
+    {
+        typeof(Control).GetMethod("OnMouseDown", Instance).Invoke(Grid, new object[] { new MouseEventArgs(MouseButtons.Left, 1, point.X, point.Y, 0) });
+    }
+
+    private string[] Products(int category)
+    {
+        return Grid.Rows[category].ChildBands[0].Rows.Where(r => !r.HiddenResolved).Select(r => r.Cells["ProductName"].Text).ToArray();
+    }
+
+    [Fact]
+    public void SiblingRowsOnly_AChildHeadersFilterDropDownFiltersThatParentsProductsAlone()
+    {
+        Grid.Rows[0].Expanded = true;
+        Grid.Rows[1].Expanded = true;
+        UltraOptionSet options = Field<UltraOptionSet>("optionRowFilterMode");
+        options.CheckedIndex = 1;
+        // The first Products header is the one over Beverages' products.
+        System.Drawing.Rectangle header = Grid.DisplayLayout.Bands[1].Columns["ProductName"].Header.GetUIElement().Rect;
+        PressAt(new System.Drawing.Point(header.Right - 8, header.Y + header.Height / 2));
+        Assert.Equal(new[] { "(All)", "(Blanks)", "(NonBlanks)", "Chai", "Chang" }, PickFromFilterDropDown("Chang"));
+        Assert.Equal(new[] { "Chang" }, Products(0));
+        Assert.Equal(3, Products(1).Length);
+        // Over the whole band, the band's own (empty) filters apply again.
+        options.CheckedIndex = 0;
+        Assert.Equal(new[] { "Chai", "Chang" }, Products(0));
+    }
+
+    [Fact]
+    public void FilterCellsAction_KeepsTheRows_AndGivesFilteredInCellsTheirAppearance()
+    {
+        Field<UltraComboEditor>("cmbRowFilterAction").Value = RowFilterAction.FilterCells;
+        Grid.DisplayLayout.Override.FilteredInCellAppearance.BackColor = System.Drawing.Color.Yellow;
+        Grid.DisplayLayout.Bands[0].ColumnFilters["CategoryName"].FilterConditions.Add(FilterComparisionOperator.Equals, "Seafood");
+        Assert.Equal(8, Grid.Rows.Count(r => !r.HiddenResolved));
+        System.Drawing.Rectangle cell = Grid.Rows[7].Cells["CategoryName"].GetUIElement(null, null).Rect;
+        System.Drawing.Rectangle other = Grid.Rows[6].Cells["CategoryName"].GetUIElement(null, null).Rect;
+        using (System.Drawing.Bitmap shot = new System.Drawing.Bitmap(Grid.Width, Grid.Height))
+        {
+            Grid.DrawToBitmap(shot, new System.Drawing.Rectangle(0, 0, Grid.Width, Grid.Height));
+            Assert.Equal(System.Drawing.Color.Yellow.ToArgb(), shot.GetPixel(cell.X + 2, cell.Y + 2).ToArgb());
+            Assert.NotEqual(System.Drawing.Color.Yellow.ToArgb(), shot.GetPixel(other.X + 2, other.Y + 2).ToArgb());
+        }
+    }
+
+    [Theory]
+    [InlineData(FilterComparisionOperator.DoesNotStartWith, "C", 6)]
+    [InlineData(FilterComparisionOperator.DoesNotEndWith, "s", 3)]
+    [InlineData(FilterComparisionOperator.DoesNotContain, "ea", 5)]
+    [InlineData(FilterComparisionOperator.NotLike, "*o*", 2)]
+    [InlineData(FilterComparisionOperator.DoesNotMatch, "^[A-D]", 4)]
+    [InlineData(FilterComparisionOperator.Like, "?ea*", 2)]
+    public void NegatedOperators_PassTheRowsTheirOperatorRefuses(FilterComparisionOperator op, string operand, int shown)
+    {
+        Grid.DisplayLayout.Bands[0].ColumnFilters["CategoryName"].FilterConditions.Add(op, operand);
+        Assert.Equal(shown, Grid.Rows.Count(r => !r.HiddenResolved));
     }
 
     [Fact]

@@ -1101,15 +1101,21 @@ Public Class FormsATests
             Dim grid As UltraGrid = form.ultraGridCardCompressedStateChange
             Assert.True(grid.DisplayLayout.Bands(0).CardView)
             Dim row As UltraGridRow = grid.Rows(0)
-            form.ultraCheckEditorCardCompressedStateChange_PreventCollapsing.Checked = True
-            row.IsCardCompressed = True
-            Assert.False(row.IsCardCompressed)
-            form.ultraCheckEditorCardCompressedStateChange_PreventCollapsing.Checked = False
-            row.IsCardCompressed = True
+            ' The cards start compressed, a caption line high; a press on the caption's button expands or compresses the card.
             Assert.True(row.IsCardCompressed)
+            Dim card As Rectangle = row.GetUIElement().Rect
+            Dim line As Integer = card.Height - 2
+            Dim pressButton As Action = Sub() GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, card.Right - line \ 2 - 1, card.Y + 1 + line \ 2, 0)})
             form.ultraCheckEditorCardCompressedStateChange_PreventExpanding.Checked = True
-            row.IsCardCompressed = False
+            pressButton()
             Assert.True(row.IsCardCompressed)
+            form.ultraCheckEditorCardCompressedStateChange_PreventExpanding.Checked = False
+            pressButton()
+            Assert.False(row.IsCardCompressed)
+            Assert.True(row.GetUIElement().Rect.Height > 3 * line)
+            form.ultraCheckEditorCardCompressedStateChange_PreventCollapsing.Checked = True
+            pressButton()
+            Assert.False(row.IsCardCompressed)
         Finally
             explorer.Dispose()
         End Try

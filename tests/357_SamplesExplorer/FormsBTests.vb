@@ -329,6 +329,18 @@ Public Class FormsBTests
             f.Show()
             Dim g As UltraGrid = Grid(f, "gridRowProperties")
             Dim o As UltraGridOverride = g.DisplayLayout.Override
+            ' The grid lies right of the options and below the title; its first row is expanded.
+            Assert.True(g.Left >= CType(Ctl(f, "Panel2"), Control).Right AndAlso g.Top >= CType(Ctl(f, "Panel1"), Control).Bottom AndAlso g.Height > 100)
+            Assert.True(g.Rows(0).Expanded)
+            ' Row selectors take room left of the cells.
+            Dim cellRect As Func(Of Rectangle) = Function()
+                                                     g.DisplayLayout.UIElement.DirtyChildElements()
+                                                     Return g.DisplayLayout.UIElement.GetDescendant(GetType(CellUIElement), g.Rows(1).Cells("FirstName")).Rect
+                                                 End Function
+            Dim withSelectors As Rectangle = cellRect()
+            CType(Ctl(f, "chkRowSelectors"), CheckBox).Checked = False
+            Assert.True(cellRect().Left < withSelectors.Left)
+            CType(Ctl(f, "chkRowSelectors"), CheckBox).Checked = True
             ' Load turned row selectors and expansion indicators on; each band 0 row has its preview text.
             Assert.Equal(Infragistics.Win.DefaultableBoolean.True, o.RowSelectors)
             Assert.Equal(Infragistics.Win.UltraWinGrid.ShowExpansionIndicator.CheckOnDisplay, o.ExpansionIndicator)
@@ -349,12 +361,22 @@ Public Class FormsBTests
             Assert.Equal(30, o.RowSpacingBefore)
             Assert.Equal(30, o.RowSpacingAfter)
             Assert.Equal(30, o.DefaultRowHeight)
+            Dim withoutPreview As Rectangle = cellRect()
             CType(Ctl(f, "chkAutoPreview"), CheckBox).Checked = True
             Assert.True(g.DisplayLayout.Bands(0).AutoPreviewEnabled)
+            ' A preview line under the first row moves the second one down.
+            Assert.True(cellRect().Top > withoutPreview.Top)
             Assert.Equal(2, g.DisplayLayout.Bands(0).AutoPreviewMaxLines)
             Dim alternate As CheckBox = CType(Ctl(f, "chkAlternateRowColor"), CheckBox)
             alternate.Checked = True
             Assert.Equal(Color.Cyan, o.RowAlternateAppearance.BackColor)
+            ' The second row is drawn cyan.
+            g.DisplayLayout.UIElement.DirtyChildElements()
+            Dim second As Rectangle = g.DisplayLayout.UIElement.GetDescendant(GetType(CellUIElement), g.Rows(1).Cells("FirstName")).Rect
+            Using picture As New Bitmap(g.Width, g.Height)
+                g.DrawToBitmap(picture, New Rectangle(0, 0, g.Width, g.Height))
+                Assert.Equal(Color.Cyan.ToArgb(), picture.GetPixel(second.Right - 3, second.Top + 3).ToArgb())
+            End Using
             alternate.Checked = False
             alternate.Checked = True
             Assert.Equal(Color.DarkBlue, o.RowAlternateAppearance.ForeColor)
@@ -423,9 +445,13 @@ Public Class FormsBTests
             Assert.True(g.PerformAction(UltraGridAction.EnterEditMode))
             Dim list As ComboBox = g.Controls.OfType(Of ComboBox)().Single()
             Assert.Equal("Sprocket   SKU-1003   $.95", list.GetItemText(list.Items(2)))
+            ' The drop-down tells it is dropped down while the cell's list is.
+            Invoke(list, "OnDropDown", EventArgs.Empty)
+            Assert.True(dropDown.IsDroppedDown)
             list.SelectedIndex = 2
             Invoke(list, "OnSelectionChangeCommitted", EventArgs.Empty)
             Invoke(list, "OnDropDownClosed", EventArgs.Empty)
+            Assert.False(dropDown.IsDroppedDown)
             g.PerformAction(UltraGridAction.ExitEditMode)
             Assert.Equal("Sprocket", added.Cells("ProductID").Text)
             Assert.Equal("SKU# SKU-1003", added.Cells("Description").Value)
@@ -733,6 +759,60 @@ Public Class FormsBTests
     End Sub
 
     <Fact>
+    Public Sub ViewStylesCardViewBoxesShowABandsRowsAsCards()
+        Dim f As New frmViewStyles()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f)
+            Dim line As Integer = g.Rows(0).GetUIElement().Rect.Height
+            CType(Ctl(f, "chkBand0CardView"), CheckBox).Checked = True
+            ' A card a shuttle: its caption and a line a shown column; the cards fill a column of the card area, then the next.
+            Dim first As Rectangle = g.Rows(0).GetUIElement().Rect
+            Dim second As Rectangle = g.Rows(1).GetUIElement().Rect
+            Dim last As Rectangle = g.Rows(g.Rows.Count - 1).GetUIElement().Rect
+            Assert.Equal(4 * line + 2, first.Height)
+            Assert.Equal(first.X, second.X)
+            Assert.True(second.Y > first.Bottom)
+            Assert.True(last.X > first.Right)
+            PressAt(g, g.Rows(1).GetUIElement())
+            Assert.Same(g.Rows(1), g.ActiveRow)
+            ' Multi band: an expanded shuttle's flights show as cards under it.
+            CType(Ctl(f, "chkBand0CardView"), CheckBox).Checked = False
+            CType(Ctl(f, "optMultiBand"), RadioButton).Checked = True
+            CType(Ctl(f, "chkBand1CardView"), CheckBox).Checked = True
+            g.Rows(0).Expanded = True
+            Dim flight As Rectangle = g.Rows(0).ChildBands(0).Rows(0).GetUIElement().Rect
+            Assert.True(flight.Height > 3 * line)
+            Assert.True(flight.Y > g.Rows(0).GetUIElement().Rect.Bottom)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PrintDemoCardStyleAndMaxRowsAndColumnsLayTheCardsOut()
+        Dim f As New frmPrintDemo()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f, "gridPrintDemo")
+            CType(Ctl(f, "cboCardStyle"), ComboBox).SelectedIndex = 2
+            Assert.True(g.DisplayLayout.Bands(0).CardView)
+            ' Room for two cards one above the other; with one row and one column of cards the second card is
+            ' scrolled out of the card area until its row is made active.
+            Dim first As Rectangle = g.Rows(0).GetUIElement().Rect
+            Assert.True(g.Rows(1).GetUIElement().Rect.Y > first.Bottom)
+            CType(Ctl(f, "txtMaxRows"), TextBox).Text = "1"
+            CType(Ctl(f, "txtMaxCols"), TextBox).Text = "1"
+            Assert.Null(g.Rows(1).GetUIElement())
+            g.ActiveRow = g.Rows(1)
+            Assert.Equal(first, g.Rows(1).GetUIElement().Rect)
+            Assert.Null(g.Rows(0).GetUIElement())
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub MergedCellsCombosSetTheOverrideAndColumnMergeSettings()
         Dim f As New frmMergedCells()
         Try
@@ -965,6 +1045,123 @@ Public Class FormsBTests
         End Try
     End Sub
 
+    ' A press on the column header's filter button, as the mouse gives it; returns the menu it shows.
+    Private Shared Function PressFilterButton(ByVal g As UltraGrid, ByVal key As String, ByVal menuField As String) As ContextMenuStrip
+        Dim r As Rectangle = g.DisplayLayout.Bands(0).Columns(key).Header.GetUIElement().Rect
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.Right - 8, r.Y + r.Height \ 2, 0)})
+        Return CType(GetType(UltraGrid).GetField(menuField, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(g), ContextMenuStrip)
+    End Function
+
+    Private Shared Function CheckList(ByVal menu As ContextMenuStrip) As CheckedListBox
+        Return CType(menu.Items.OfType(Of ToolStripControlHost)().Single().Control, CheckedListBox)
+    End Function
+
+    ' The stock menu's own "Low" item filters the products low in stock.
+    <Fact>
+    Public Sub CustomFilterMenus_TheStockHeadersLowItemShowsTheLowStockProducts()
+        Dim f As New frmExcelStyleFiltering()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f, "ultraGrid")
+            Dim menu As ContextMenuStrip = PressFilterButton(g, "UnitsInStock", "filterProviderMenu")
+            menu.Items(3).PerformClick()
+            Assert.Equal(New String() {"Chang", "Aniseed Syrup", "Queso Cabrales", "Sir Rodney's Scones"}, Texts(g, "ProductName").ToArray())
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' Customer checked to SuperMart alone: the product list then hides impossible items, or lists them all.
+    <Fact>
+    Public Sub ExcelFiltering_CheckedCustomerFiltersRows_AndTheProductListFollowsTheCombo()
+        Dim f As New frmExcelFiltering()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f, "gridData")
+            Dim menu As ContextMenuStrip = PressFilterButton(g, "Customer", "filterProviderMenu")
+            Dim list As CheckedListBox = CheckList(menu)
+            For i As Integer = 1 To list.Items.Count - 1
+                list.SetItemChecked(i, CStr(list.Items(i)) = "SuperMart")
+            Next
+            menu.Items.Cast(Of ToolStripItem)().Last().PerformClick()
+            Assert.True(Texts(g, "Customer").All(Function(c) c = "SuperMart"))
+            Assert.Equal(New String() {"(Select All)", "Cookies", "Milk", "Produce"}, CheckList(PressFilterButton(g, "Product", "filterProviderMenu")).Items.Cast(Of String)().ToArray())
+            CType(Ctl(f, "cboFunctionality"), Infragistics.Win.UltraWinEditors.UltraComboEditor).SelectedIndex = 1
+            Assert.Equal(8, CheckList(PressFilterButton(g, "Product", "filterProviderMenu")).Items.Count)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' With the operators shown, the City cell's operator button drops down the operators; Contains widens the typed "s" filter, the cell's clear button drops it.
+    <Fact>
+    Public Sub FilterRowOperatorDropDown_ChangesTheOperator_AndTheClearButtonClearsTheCell()
+        Dim f As New frmFilterRow()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f)
+            Combo(f, "ultraComboEditorOverrideFilterOperatorLocation").Value = FilterOperatorLocation.WithOperand
+            Dim cell As Rectangle = g.Rows.FilterRow.Cells("City").GetUIElement(Nothing, Nothing).Rect
+            PressAt(g, g.Rows.FilterRow.Cells("City").GetUIElement(Nothing, Nothing))
+            g.Controls.OfType(Of TextBox)().Single().Text = "s"
+            Assert.Equal(New String() {"Sao Paulo", "Seattle", "Seattle", "Stuttgart", "Sao Paulo"}, Texts(g, "City").ToArray())
+            GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, New Object() {New MouseEventArgs(MouseButtons.Left, 1, cell.X + 4, cell.Y + cell.Height \ 2, 0)})
+            Dim menu As ContextMenuStrip = CType(GetType(UltraGrid).GetField("filterOperatorDropDown", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(g), ContextMenuStrip)
+            Assert.Equal(16, menu.Items.Count)
+            menu.Items.Cast(Of ToolStripItem)().Single(Function(i) i.Text.EndsWith(" Contains")).PerformClick()
+            menu.Close()
+            Assert.Equal(8, Texts(g, "City").Count)
+            Assert.Contains("Marseille", Texts(g, "City"))
+            ' The cell's clear button is left of the row's (City is not the last column).
+            GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, New Object() {New MouseEventArgs(MouseButtons.Left, 1, cell.Right - 5, cell.Y + cell.Height \ 2, 0)})
+            Assert.Equal(g.Rows.Count, Texts(g, "City").Count)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' Operators above the operands get their own line; a drop-down list operand filters on the city picked.
+    <Fact>
+    Public Sub FilterRowOperatorsAboveAndOperandList_PickingACityFiltersOnIt()
+        Dim f As New frmFilterRow()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f)
+            Combo(f, "ultraComboEditorOverrideFilterOperatorLocation").Value = FilterOperatorLocation.AboveOperand
+            Combo(f, "ultraComboEditorOverrideFilterOperandStyle").Value = FilterOperandStyle.DropDownList
+            Dim cell As Rectangle = g.Rows.FilterRow.Cells("City").GetUIElement(Nothing, Nothing).Rect
+            GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, New Object() {New MouseEventArgs(MouseButtons.Left, 1, cell.X + 4, cell.Y - cell.Height \ 2, 0)})
+            Assert.NotNull(GetType(UltraGrid).GetField("filterOperatorDropDown", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(g))
+            PressAt(g, g.Rows.FilterRow.Cells("City").GetUIElement(Nothing, Nothing))
+            Dim list As ComboBox = g.Controls.OfType(Of ComboBox)().Single()
+            Assert.Equal("(All)", CType(list.Items(0), Infragistics.Win.ValueListItem).DisplayText)
+            list.SelectedIndex = list.Items.Cast(Of Infragistics.Win.ValueListItem)().ToList().FindIndex(Function(i) i.DisplayText = "Bergen")
+            GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(list, New Object() {EventArgs.Empty})
+            Assert.Equal(New String() {"Bergen"}, Texts(g, "City").ToArray())
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' On the Enter key trigger, typing keeps the rows until Enter.
+    <Fact>
+    Public Sub FilterRowOnEnterKey_FiltersOnlyWhenEnterIsPressed()
+        Dim f As New frmFilterRow()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f)
+            Combo(f, "ultraComboEditorOverrideFilterEvaluationTrigger").Value = FilterEvaluationTrigger.OnEnterKey
+            PressAt(g, g.Rows.FilterRow.Cells("City").GetUIElement(Nothing, Nothing))
+            Dim box As TextBox = g.Controls.OfType(Of TextBox)().Single()
+            box.Text = "se"
+            Assert.Equal(g.Rows.Count, Texts(g, "City").Count)
+            GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, New Object() {New KeyEventArgs(Keys.Enter)})
+            Assert.Equal(New String() {"Seattle", "Seattle"}, Texts(g, "City").ToArray())
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub SortHeaderClicks_SortTheShuttlesByName_UpThenDown()
         Dim f As New frmSort()
@@ -987,22 +1184,28 @@ Public Class FormsBTests
         Try
             f.Show()
             Dim g As UltraGrid = Grid(f, "gridUIElements")
-            Dim row As UltraGridRow = g.Rows(0)
-            Dim rowElement As New RowUIElement(g.DisplayLayout.UIElement, row)
-            rowElement.Rect = New Rectangle(0, 20, 400, 20)
-            Dim cellElement As New CellUIElement(rowElement, row.Cells("FirstName"))
-            cellElement.Rect = New Rectangle(10, 20, 100, 20)
-            Invoke(f, "gridUIElements_MouseEnterElement", g, New Infragistics.Win.UIElementEventArgs(cellElement))
+            ' The grid has its room between the title panel and the properties panel.
+            Assert.True(g.Top >= CType(Ctl(f, "Panel1"), Control).Bottom AndAlso g.Bottom <= CType(Ctl(f, "Splitter2"), Control).Top AndAlso g.Height > 100)
+            Application.DoEvents()
+            ' The mouse over a cell lists the cell element's properties and ancestors and colours the cell.
+            Dim cell As UltraGridCell = g.Rows(1).Cells("FirstName")
+            Dim cellRect As Rectangle = g.DisplayLayout.UIElement.GetDescendant(GetType(CellUIElement), cell).Rect
+            Invoke(g, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, cellRect.X + 5, cellRect.Y + 5, 0))
             Dim list As ListView = CType(Ctl(f, "lvwProperties"), ListView)
             Assert.Equal("False", list.Items(0).SubItems(1).Text)
             Assert.Equal("2", list.Items(10).SubItems(1).Text)
-            Assert.Equal(cellElement.Rect.ToString(), list.Items(12).SubItems(1).Text)
+            Assert.Equal(cellRect.ToString(), list.Items(12).SubItems(1).Text)
             Dim ancestors As String = CType(Ctl(f, "txtAncestors"), TextBox).Text
             Assert.StartsWith("UltraWinGrid.CellUIElement", ancestors)
             Assert.Contains("UltraWinGrid.RowUIElement", ancestors)
-            ' Leaving the cell shows the row's ancestors.
-            Invoke(f, "gridUIElements_MouseLeaveElement", g, New Infragistics.Win.UIElementEventArgs(cellElement))
-            Assert.StartsWith("UltraWinGrid.RowUIElement", CType(Ctl(f, "txtAncestors"), TextBox).Text)
+            Assert.Equal(Color.Red, cell.Appearance.BackColor)
+            ' Over a column header the cell loses its colour and the header gets it.
+            Dim header As Infragistics.Win.UltraWinGrid.ColumnHeader = g.DisplayLayout.Bands(0).Columns("LastName").Header
+            Dim headerRect As Rectangle = g.DisplayLayout.UIElement.GetDescendant(GetType(HeaderUIElement), header).Rect
+            Invoke(g, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, headerRect.X + 5, headerRect.Y + 5, 0))
+            Assert.NotEqual(Color.Red, cell.Appearance.BackColor)
+            Assert.Equal(Color.Red, header.Appearance.BackColor)
+            Assert.StartsWith("TextUIElement", CType(Ctl(f, "txtAncestors"), TextBox).Text)
             ' Alpha blending on.
             CType(Ctl(f, "chkEnableAlphaBlending"), CheckBox).Checked = True
             Assert.Equal(Infragistics.Win.AlphaBlendMode.Enabled, g.AlphaBlendMode)
@@ -1170,3 +1373,6 @@ Public Class FormsBTests
     End Sub
 
 End Class
+
+
+

@@ -214,6 +214,20 @@ Public Class FormsCTests
             Assert.Equal("firstContact", sorted.Key)
             Pick(form, "cmbGroupByBreakBehavior_GroupByMode", "Year")
             Assert.Equal(GroupByMode.Year, sorted.GroupByMode)
+            ' The customers show under one group-by row per year of first contact.
+            Assert.True(g.Rows.IsGroupByRows)
+            Dim years As New List(Of Integer)
+            For Each group As UltraGridRow In g.Rows
+                Dim customers As List(Of UltraGridRow) = group.ChildBands(0).Rows.Cast(Of UltraGridRow)().ToList()
+                Dim year As Integer = CDate(customers(0).Cells("firstContact").Value).Year
+                Assert.All(customers, Sub(c) Assert.Equal(year, CDate(c.Cells("firstContact").Value).Year))
+                Assert.Equal(String.Format("firstContact : {0} ({1} {2})", year, customers.Count, If(customers.Count = 1, "item", "items")), group.Description)
+                years.Add(year)
+            Next
+            Assert.Equal(years.OrderBy(Function(y) y).Distinct().ToList(), years)
+            ' Another tab loads the saved layout back: the grouping goes with it.
+            SelectTab(form, "doubleClickEvents")
+            Assert.False(g.Rows.IsGroupByRows)
         Finally
             explorer.Dispose()
         End Try
@@ -426,6 +440,82 @@ Public Class FormsCTests
             Assert.Equal(CType(first.Tag, RowEditTemplateUIType), Field(Of UltraGrid)(form, "ultraGrid1").DisplayLayout.Override.RowEditTemplateUIType)
         Finally
             explorer.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>A left press in the middle of the bounds, a move to the point and a release there, as the mouse gives them.</summary>
+    Private Shared Sub Drag(ByVal g As UltraGrid, ByVal from As Rectangle, ByVal [to] As Point)
+        Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
+        GetType(Control).GetMethod("OnMouseDown", flags).Invoke(g, New Object() {New MouseEventArgs(MouseButtons.Left, 1, from.X + from.Width \ 2, from.Y + from.Height \ 2, 0)})
+        GetType(Control).GetMethod("OnMouseMove", flags).Invoke(g, New Object() {New MouseEventArgs(MouseButtons.Left, 0, [to].X, [to].Y, 0)})
+        GetType(Control).GetMethod("OnMouseUp", flags).Invoke(g, New Object() {New MouseEventArgs(MouseButtons.Left, 1, [to].X, [to].Y, 0)})
+    End Sub
+
+    ' frmPrintDemo: with group-by rows on, a header dragged into the group-by box groups the flights; each top group
+    ' is expanded and starts a printed page (InitializeGroupByRow).
+    <Fact>
+    Public Sub PrintDemo_GroupByRowsFromAHeaderDraggedIntoTheBox()
+        Dim f As New frmPrintDemo()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Field(Of UltraGrid)(f, "gridPrintDemo")
+            Field(Of Infragistics.Win.UltraWinEditors.UltraCheckEditor)(f, "checkBoxGroupByRow").Checked = True
+            Dim column As UltraGridColumn = g.DisplayLayout.Bands(0).Columns.Cast(Of UltraGridColumn)().First(Function(c) Not c.Hidden)
+            Drag(g, column.Header.GetUIElement().Rect, New Point(g.Width \ 2, 5))
+            Assert.True(column.IsGroupByColumn)
+            Assert.True(g.Rows.IsGroupByRows)
+            Assert.All(g.Rows.Cast(Of UltraGridRow)(), Sub(r) Assert.True(r.Expanded AndAlso r.StartsNewPrintedPage))
+            Assert.StartsWith(column.Header.Caption & " : ", g.Rows(0).Description)
+            ' Group-by off again: the flights are the grid's rows.
+            Field(Of Infragistics.Win.UltraWinEditors.UltraCheckEditor)(f, "checkBoxGroupByRow").Checked = False
+            Assert.False(g.Rows(0).IsGroupByRow)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' frmSummaries52: the rows are grouped by Category 1; each group-by row shows the summaries of its group's rows.
+    <Fact>
+    Public Sub Summaries52_GroupByRowsShowTheirGroupsSummaries()
+        Dim f As New frmSummaries52()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Field(Of UltraGrid)(f, "UltraGrid1")
+            Dim group As UltraGridGroupByRow = CType(g.Rows(0), UltraGridGroupByRow)
+            Dim prices As List(Of Decimal) = group.ChildBands(0).Rows.Cast(Of UltraGridRow)().Select(Function(r) Convert.ToDecimal(r.Cells("Price").Value)).ToList()
+            Assert.StartsWith(group.Description & " ", group.DescriptionWithSummaries)
+            Assert.Contains(String.Format("Avg = {0:c}", prices.Average()), group.DescriptionWithSummaries)
+            Dim other As UltraGridGroupByRow = CType(g.Rows(1), UltraGridGroupByRow)
+            Assert.NotEqual(group.DescriptionWithSummaries.Substring(group.Description.Length), other.DescriptionWithSummaries.Substring(other.Description.Length))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' frmFilters: the basic creation filter takes the expansion indicators out of the grid's group-by rows, or puts the
+    ' custom picture in their place.
+    <Fact>
+    Public Sub Filters_BasicCreationFilterChangesTheGroupByRowsIndicators()
+        ' The explorer points the sample pictures at the part's Graphics folder.
+        NewExplorer().Dispose()
+        Dim f As New frmFilters()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Field(Of UltraGrid)(f, "ultraGridBasicCreationFilter")
+            g.Dock = DockStyle.None
+            g.Size = New Size(500, 300)
+            Dim groupRow As Func(Of GroupByRowUIElement) = Function()
+                                                                g.DisplayLayout.UIElement.DirtyChildElements()
+                                                                g.DisplayLayout.UIElement.VerifyChildElements()
+                                                                Return g.DisplayLayout.UIElement.ChildElements.OfType(Of GroupByRowUIElement)().First()
+                                                            End Function
+            Assert.Empty(groupRow().ChildElements.OfType(Of ExpansionIndicatorUIElement)())
+            Field(Of CheckBox)(f, "chkBasicCreationFilterAddCustomIndicator").Checked = True
+            Assert.Single(groupRow().ChildElements.OfType(Of ImageUIElement)())
+            Field(Of CheckBox)(f, "chkBasicCreationFilterUseFilter").Checked = False
+            Assert.Single(groupRow().ChildElements.OfType(Of ExpansionIndicatorUIElement)())
+        Finally
+            f.Dispose()
         End Try
     End Sub
 

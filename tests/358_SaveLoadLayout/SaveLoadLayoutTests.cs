@@ -1,5 +1,6 @@
 using System;
 using System.IO;
+using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
 using Infragistics.Extension.Models;
@@ -60,10 +61,14 @@ public class SaveLoadLayoutTests : IDisposable
     [Fact]
     public void CardViewCheckBox_SwitchesCardView()
     {
+        int line = Grid.Rows[0].GetUIElement().Rect.Height;
         Field<UltraCheckEditor>("chkCardView").Checked = true;
         Assert.True(Band.CardView);
+        // A card: a caption, then a line a column.
+        Assert.Equal((1 + Band.Columns.Count) * line + 2, Grid.Rows[0].GetUIElement().Rect.Height);
         Field<UltraCheckEditor>("chkCardView").Checked = false;
         Assert.False(Band.CardView);
+        Assert.Equal(line, Grid.Rows[0].GetUIElement().Rect.Height);
     }
 
     [Fact]
@@ -71,6 +76,22 @@ public class SaveLoadLayoutTests : IDisposable
     {
         Field<UltraComboEditor>("cmbCardView").Value = CardStyle.Compressed;
         Assert.Equal(CardStyle.Compressed, Band.CardSettings.Style);
+    }
+
+    [Fact]
+    public void SaveThenLoad_RestoresTheHeaderFilterPickedBeforeSaving()
+    {
+        System.Drawing.Rectangle header = Band.Columns["Processor"].Header.GetUIElement().Rect;
+        typeof(Control).GetMethod("OnMouseDown", Instance).Invoke(Grid, new object[] { new MouseEventArgs(MouseButtons.Left, 1, header.Right - 8, header.Y + header.Height / 2, 0) });
+        ContextMenuStrip dropDown = (ContextMenuStrip)typeof(UltraGrid).GetField("filterDropDown", Instance).GetValue(Grid);
+        ListBox list = (ListBox)((ToolStripControlHost)dropDown.Items[0]).Control;
+        list.SelectedItem = list.Items.Cast<Infragistics.Win.ValueListItem>().Single(i => i.DisplayText == "Intel i5");
+        typeof(Control).GetMethod("OnClick", Instance).Invoke(list, new object[] { EventArgs.Empty });
+        Field<UltraButton>("btnSave").PerformClick();
+        Band.ColumnFilters.ClearAllFilters();
+        Assert.Equal(5, Grid.Rows.Count(r => !r.HiddenResolved));
+        Field<UltraButton>("btnLoad").PerformClick();
+        Assert.Equal(new[] { "SONY", "Apple" }, Grid.Rows.Where(r => !r.HiddenResolved).Select(r => r.Cells["Computer"].Text).ToArray());
     }
 
     [Fact]

@@ -83,9 +83,14 @@ namespace TouchEnabledEditorsAndGridElements.CS.Tests
             Assert.Single(this.Find<UltraTextEditor>("ultraTextEditor").ButtonsRight);
             Assert.Single(this.Find<UltraCombo>("ultraCombo").ButtonsRight);
             Assert.Single(this.Find<UltraMaskedEdit>("ultraMaskedEdit").ButtonsLeft);
+            UltraTextEditor text = this.Find<UltraTextEditor>("ultraTextEditor");
+            var shown = text.Controls.OfType<Button>().OrderBy(b => b.Left).ToList();
+            Assert.Equal(2, shown.Count);
+            Assert.True(text.GetPositionFromCharIndex(0).X >= shown[0].Right);
             this.Toggle("ultraCheckEditor_AddButtonRightLeft");
             Assert.Empty(this.Find<UltraTextEditor>("ultraTextEditor").ButtonsLeft);
             Assert.Empty(this.Find<UltraMaskedEdit>("ultraMaskedEdit").ButtonsRight);
+            Assert.Empty(text.Controls.OfType<Button>());
         }
 
         [Fact]

@@ -134,8 +134,11 @@ namespace TouchEnabledGridElements.Tests
         public void SwitchToCardView_ShowsBandZeroAsCards()
         {
             bool before = this.Grid.DisplayLayout.Bands[0].CardView;
+            int line = this.Grid.Rows[0].GetUIElement().Rect.Height;
             this.Toggle("chkSwitchToCardView");
             Assert.Equal(!before, this.Grid.DisplayLayout.Bands[0].CardView);
+            // Each computer's card: its caption, then a line a column.
+            Assert.Equal(6 * line + 2, this.Grid.Rows[0].GetUIElement().Rect.Height);
         }
 
         [Fact]

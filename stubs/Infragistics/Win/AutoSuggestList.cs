@@ -33,7 +33,7 @@ namespace Infragistics.Win
 			this.setText = setText;
 			owner.LostFocus += (sender, e) =>
 			{
-				if (this.list == null || !this.list.Visible || !this.list.Bounds.Contains(this.list.Parent.PointToClient(Control.MousePosition)))
+				if (!this.HasMouse)
 					this.Close();
 			};
 		}
@@ -57,6 +57,12 @@ namespace Infragistics.Win
 		public bool IsShown
 		{
 			get { return this.list != null && this.list.Visible; }
+		}
+
+		/// <summary>Whether the mouse is over the shown list (a click there picks, it doesn't leave the owner).</summary>
+		public bool HasMouse
+		{
+			get { return this.IsShown && this.list.Parent != null && this.list.Bounds.Contains(this.list.Parent.PointToClient(Control.MousePosition)); }
 		}
 
 		/// <summary>A typed character or backspace, with the owner's text and selection: makes the new text, completes it and suggests.</summary>
@@ -122,6 +128,17 @@ namespace Infragistics.Win
 		{
 			if (this.list != null)
 				this.list.Visible = false;
+		}
+
+		/// <summary>Takes the list off the form (for an owner that goes away, as a grid cell's edit control does).</summary>
+		public void Remove()
+		{
+			if (this.list == null)
+				return;
+			if (this.list.Parent != null)
+				this.list.Parent.Controls.Remove(this.list);
+			this.list.Dispose();
+			this.list = null;
 		}
 
 		private void Pick(string text)

@@ -51,7 +51,7 @@ namespace Infragistics.Win
 			return null;
 		}
 
-		/// <summary>An enum data value also matches the number it stands for.</summary>
+		/// <summary>An enum data value also matches the number it stands for, and a value of another type its text.</summary>
 		public string GetText(object dataValue, ref int index)
 		{
 			for (int i = 0; i < this.valueListItems.Count; i++)
@@ -60,6 +60,16 @@ namespace Infragistics.Win
 				if (object.Equals(itemValue, dataValue)
 					|| (itemValue is System.Enum && dataValue != null && dataValue.GetType() == System.Enum.GetUnderlyingType(itemValue.GetType())
 						&& object.Equals(System.Convert.ChangeType(itemValue, dataValue.GetType()), dataValue)))
+				{
+					index = i;
+					return this.valueListItems[i].DisplayText;
+				}
+			}
+			// A data value written to a column of another type (11 to a text column holds "11") still shows its item.
+			for (int i = 0; dataValue != null && i < this.valueListItems.Count; i++)
+			{
+				object itemValue = this.valueListItems[i].DataValue;
+				if (itemValue != null && itemValue.GetType() != dataValue.GetType() && itemValue.ToString() == dataValue.ToString())
 				{
 					index = i;
 					return this.valueListItems[i].DisplayText;

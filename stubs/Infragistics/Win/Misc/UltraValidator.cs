@@ -81,6 +81,35 @@ namespace Infragistics.Win.Misc
 				valueChanged.AddEventHandler(control, changed);
 			else
 				control.TextChanged += changed;
+			control.VisibleChanged += (sender, e) => this.WatchGrids(control.FindForm());
+		}
+
+		private readonly HashSet<Infragistics.Win.UltraWinGrid.UltraGrid> watchedGrids = new HashSet<Infragistics.Win.UltraWinGrid.UltraGrid>();
+
+		/// <summary>
+		/// A grid of the form whose column edits with a validated control (its EditorComponent) has the value typed into a cell of
+		/// that column checked against the control's settings before the cell takes it (unless the trigger is Programmatic); a value
+		/// that fails is told of as for the control, and the cell keeps its value.
+		/// </summary>
+		private void WatchGrids(Control parent)
+		{
+			if (parent == null)
+				return;
+			foreach (Control child in parent.Controls)
+			{
+				Infragistics.Win.UltraWinGrid.UltraGrid grid = child as Infragistics.Win.UltraWinGrid.UltraGrid;
+				if (grid != null && this.watchedGrids.Add(grid))
+					grid.BeforeCellUpdate += (sender, e) =>
+					{
+						Control editor = e.Cell == null ? null : e.Cell.Column.EditorComponent as Control;
+						if (editor != null && this.ValidationTrigger != ValidationTrigger.Programmatic && this.settings.ContainsKey(editor))
+						{
+							bool retainFocus;
+							e.Cancel = !this.Check(editor, e.NewValue, out retainFocus);
+						}
+					};
+				this.WatchGrids(child);
+			}
 		}
 
 		public void Validate()
@@ -97,10 +126,17 @@ namespace Infragistics.Win.Misc
 		/// <summary>Validates the control; a failure raises ValidationError and notifies. Returns whether the focus may leave the control.</summary>
 		private bool Check(Control control, bool leaving)
 		{
+			bool retainFocus;
+			return this.Check(control, ValueOf(control), out retainFocus) || !(leaving && retainFocus);
+		}
+
+		/// <summary>Validates the value as the control's (the control's own, or one typed into a grid cell it edits); returns whether it is valid, and whether a failure keeps the focus.</summary>
+		private bool Check(Control control, object value, out bool retainFocus)
+		{
+			retainFocus = false;
 			ValidationSettings vs;
 			if (!this.settings.TryGetValue(control, out vs))
 				return true;
-			object value = ValueOf(control);
 			bool empty = value == null || value is DBNull || (value is string && ((string)value).Length == 0);
 			bool valid = empty ? !vs.IsRequired : Meets(vs.Condition, value);
 			if (valid)
@@ -118,7 +154,8 @@ namespace Infragistics.Win.Misc
 			if (this.ValidationError != null)
 				this.ValidationError(this, args);
 			this.ShowError(control, args.NotificationSettings);
-			return !(leaving && args.RetainFocus);
+			retainFocus = args.RetainFocus;
+			return false;
 		}
 
 		/// <summary>The error appearance's colours on the control, and the notification its action names.</summary>
@@ -182,7 +219,9 @@ namespace Infragistics.Win.Misc
 			var op = condition as OperatorCondition;
 			if (op != null)
 			{
-				int c = Compare(value, op.CompareValue, op.DataType);
+				int? c = Compare(value, op.CompareValue, op.DataType);
+				if (c == null)
+					return false;
 				switch (op.ConditionOperator)
 				{
 					case ConditionOperator.Equals: return c == 0;
@@ -196,10 +235,19 @@ namespace Infragistics.Win.Misc
 			return true;
 		}
 
-		private static int Compare(object value, object bound, Type dataType)
+		/// <summary>How the value compares with the bound as the data type; a value that is no such data (typed text like "abc") meets no condition.</summary>
+		private static int? Compare(object value, object bound, Type dataType)
 		{
 			Type type = dataType ?? bound.GetType();
-			var a = (IComparable)Convert.ChangeType(value, type);
+			IComparable a;
+			try
+			{
+				a = (IComparable)Convert.ChangeType(value, type);
+			}
+			catch (Exception e) when (e is FormatException || e is InvalidCastException || e is OverflowException)
+			{
+				return null;
+			}
 			return a.CompareTo(Convert.ChangeType(bound, type));
 		}
 

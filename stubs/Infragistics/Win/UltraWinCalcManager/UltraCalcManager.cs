@@ -139,6 +139,15 @@ namespace Infragistics.Win.UltraWinCalcManager
 			System.Collections.Generic.List<Infragistics.Win.UltraWinGrid.UltraGridRow> list = new System.Collections.Generic.List<Infragistics.Win.UltraWinGrid.UltraGridRow>(rows);
 			if (list.Count == 0)
 				return false;
+			// Group-by rows hold no values: their groups' rows are evaluated.
+			if (rows.IsGroupByRows)
+			{
+				foreach (Infragistics.Win.UltraWinGrid.UltraGridRow group in list)
+					foreach (Infragistics.Win.UltraWinGrid.UltraGridChildBand groupRows in group.ChildBands)
+						if (RecalculateRows(groupRows.Rows))
+							changed = true;
+				return changed;
+			}
 			Infragistics.Win.UltraWinGrid.UltraGridBand band = list[0].Band;
 			foreach (Infragistics.Win.UltraWinGrid.UltraGridColumn column in band.Columns)
 			{
@@ -507,7 +516,7 @@ namespace Infragistics.Win.UltraWinCalcManager
 		{
 			foreach (Infragistics.Win.UltraWinGrid.UltraGridRow row in rows)
 			{
-				if (row.Band == band)
+				if (row.Band == band && !row.IsGroupByRow)
 					found.Add(row);
 				else
 					foreach (Infragistics.Win.UltraWinGrid.RowsCollection childRows in row.ChildRowsCollections)

@@ -40,7 +40,7 @@ namespace Infragistics.Win.UltraWinEditors
 			return control != null && buttonsOfControls.TryGetValue(control, out button) ? button : null;
 		}
 
-		/// <summary>Drops the control down: the owning control raises BeforeEditorButtonDropDown first (a cancel keeps it closed); the control shows.</summary>
+		/// <summary>Drops the control down: the owning control raises BeforeEditorButtonDropDown first (a cancel keeps it closed); the control shows under the editor.</summary>
 		public bool DropDown()
 		{
 			if (this.IsDroppedDown)
@@ -50,6 +50,10 @@ namespace Infragistics.Win.UltraWinEditors
 			this.IsDroppedDown = true;
 			if (this.control != null)
 			{
+				// The control shows just under the editor the button belongs to.
+				Control editor = this.Owner as Control;
+				if (editor != null && editor.Parent != null && this.control.Parent != null)
+					this.control.Location = this.control.Parent.PointToClient(editor.Parent.PointToScreen(new System.Drawing.Point(editor.Left, editor.Bottom)));
 				this.control.Visible = true;
 				this.control.BringToFront();
 			}

@@ -13,52 +13,146 @@ namespace Infragistics.Win.UltraWinEditors
 	{
 		private const int ButtonWidth = 16;
 
-		/// <summary>The controls whose buttons show already (a control's handle can be made more than once).</summary>
-		private static readonly System.Runtime.CompilerServices.ConditionalWeakTable<Control, object> Shown = new System.Runtime.CompilerServices.ConditionalWeakTable<Control, object>();
+		/// <summary>The buttons shown on one control, and the widths they take at its left and right.</summary>
+		private sealed class Strip
+		{
+			public Control Owner;
+			public EditorButtonsCollection Left, Right;
+			public int RightReserve, LeftTaken, RightTaken;
+			public readonly System.Collections.Generic.List<Control> Controls = new System.Collections.Generic.List<Control>();
+			/// <summary>Keeps the owner's text between the buttons again (set once the owner's text is first kept).</summary>
+			public System.Action Keep;
+		}
 
+		/// <summary>The controls whose buttons show already (a control's handle can be made more than once).</summary>
+		private static readonly System.Runtime.CompilerServices.ConditionalWeakTable<Control, Strip> Shown = new System.Runtime.CompilerServices.ConditionalWeakTable<Control, Strip>();
+
+		private const System.Reflection.BindingFlags Inner = System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic;
+
+		/// <summary>Shows the buttons on the owner, and shows them anew whenever a button is added to or removed from either side.</summary>
 		public static void Show(Control owner, EditorButtonsCollection left, EditorButtonsCollection right, int rightReserve)
 		{
-			object shownBefore;
-			if (Shown.TryGetValue(owner, out shownBefore))
+			Strip strip;
+			if (Shown.TryGetValue(owner, out strip))
 				return;
-			Shown.Add(owner, null);
+			strip = new Strip { Owner = owner, Left = left, Right = right, RightReserve = rightReserve };
+			Shown.Add(owner, strip);
+			left.Changed += () => Lay(strip);
+			right.Changed += () => Lay(strip);
+			Lay(strip);
+		}
+
+		/// <summary>The widths the owner's buttons take at its left and at its right (both 0 while it shows none).</summary>
+		internal static void Taken(Control owner, out int left, out int right)
+		{
+			Strip strip;
+			left = right = 0;
+			if (Shown.TryGetValue(owner, out strip))
+			{
+				left = strip.LeftTaken;
+				right = strip.RightTaken;
+			}
+		}
+
+		private static void Lay(Strip strip)
+		{
+			foreach (Control shown in strip.Controls)
+			{
+				strip.Owner.Controls.Remove(shown);
+				shown.Dispose();
+			}
+			strip.Controls.Clear();
 			int x = 0;
-			foreach (EditorButtonBase button in left)
-				x += Add(owner, button, x, false, 0);
-			int leftTaken = x;
+			foreach (EditorButtonBase button in strip.Left)
+				x += Add(strip, button, x, false);
+			strip.LeftTaken = x;
 			x = 0;
-			for (int i = right.Count - 1; i >= 0; i--)
-				x += Add(owner, right[i], x, true, rightReserve);
-			if (leftTaken > 0)
-				KeepTextBetween(owner, leftTaken, rightReserve + x);
+			for (int i = strip.Right.Count - 1; i >= 0; i--)
+				x += Add(strip, strip.Right[i], x, true);
+			strip.RightTaken = x;
+			if (strip.Owner is TextBoxBase)
+				KeepTextBetween(strip, (TextBoxBase)strip.Owner);
+			else
+				KeepTextBetween(strip);
+			strip.Owner.Invalidate();
 		}
 
 		/// <summary>A combo's text box (Mono's combo box holds one) is kept between the left buttons and the right ones, so no text hides under them.</summary>
-		private static void KeepTextBetween(Control owner, int left, int rightTaken)
+		private static void KeepTextBetween(Strip strip)
 		{
-			System.Reflection.FieldInfo field = owner is ComboBox ? typeof(ComboBox).GetField("textbox_ctrl", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic) : null;
+			if (strip.Keep != null)
+			{
+				strip.Keep();
+				return;
+			}
+			Control owner = strip.Owner;
+			System.Reflection.FieldInfo field = owner is ComboBox ? typeof(ComboBox).GetField("textbox_ctrl", Inner) : null;
 			Control text = field == null ? null : field.GetValue(owner) as Control;
 			if (text == null)
 				return;
+			// Where the combo itself puts its text box, as gaps from its edges.
+			int leftGap = text.Left, rightGap = owner.ClientSize.Width - text.Right;
 			System.EventHandler keep = (sender, e) =>
 			{
-				int right = System.Math.Min(text.Right, owner.ClientSize.Width - rightTaken);
-				if (text.Left < left || text.Right > right)
-					text.SetBounds(System.Math.Max(left, text.Left), text.Top, System.Math.Max(0, right - System.Math.Max(left, text.Left)), text.Height);
+				int left = System.Math.Max(leftGap, strip.LeftTaken);
+				int right = owner.ClientSize.Width - System.Math.Max(rightGap, strip.RightReserve + strip.RightTaken);
+				if (text.Left != left || text.Right != right)
+					text.SetBounds(left, text.Top, System.Math.Max(0, right - left), text.Height);
 			};
 			text.Move += keep;
 			text.Resize += keep;
-			keep(null, null);
+			strip.Keep = () => keep(null, null);
+			strip.Keep();
+		}
+
+		/// <summary>
+		/// A text box (Mono's, which draws its own text) starts its text right of the left buttons, and after it scrolls to its caret
+		/// it scrolls on until the caret shows between the left and right buttons.
+		/// </summary>
+		private static void KeepTextBetween(Strip strip, TextBoxBase box)
+		{
+			object document = typeof(TextBoxBase).GetField("document", Inner)?.GetValue(box);
+			System.Reflection.FieldInfo margin = document?.GetType().GetField("left_margin", Inner);
+			System.Reflection.MethodInfo measure = typeof(TextBoxBase).GetMethod("CalculateDocument", Inner, null, System.Type.EmptyTypes, null);
+			if (margin == null || measure == null)
+				return;
+			if (strip.Keep == null)
+			{
+				int natural = (int)margin.GetValue(document);
+				strip.Keep = () =>
+				{
+					margin.SetValue(document, natural + strip.LeftTaken);
+					measure.Invoke(box, null);
+				};
+				System.Reflection.EventInfo moved = document.GetType().GetEvent("CaretMoved", Inner);
+				ScrollBar scroll = typeof(TextBoxBase).GetField("hscroll", Inner)?.GetValue(box) as ScrollBar;
+				System.Reflection.PropertyInfo caret = document.GetType().GetProperty("Caret", Inner);
+				if (moved != null && scroll != null && caret != null)
+					moved.GetAddMethod(true).Invoke(document, new object[] { new System.EventHandler((sender, e) =>
+					{
+						if (box.Multiline || strip.LeftTaken + strip.RightTaken == 0)
+							return;
+						int x = ((Point)caret.GetValue(document)).X - scroll.Value;
+						int over = x - (box.ClientSize.Width - strip.RightTaken - 2);
+						int under = natural + strip.LeftTaken - x;
+						if (over > 0)
+							scroll.Value = System.Math.Min(scroll.Maximum, scroll.Value + over);
+						else if (under > 0 && scroll.Value > 0)
+							scroll.Value = System.Math.Max(scroll.Minimum, scroll.Value - under);
+					}) });
+			}
+			strip.Keep();
 		}
 
 		/// <summary>Adds the button's controls at the offset from the owner's left (or right) edge; returns the width taken.</summary>
-		private static int Add(Control owner, EditorButtonBase button, int offset, bool fromRight, int rightReserve)
+		private static int Add(Strip strip, EditorButtonBase button, int offset, bool fromRight)
 		{
+			Control owner = strip.Owner;
 			SpinEditorButton spin = button as SpinEditorButton;
 			if (spin != null)
 			{
-				Place(owner, Make("▲", () => spin.PerformClick(SpinButtonItem.Next)), offset + (fromRight ? ButtonWidth : 0), fromRight, rightReserve);
-				Place(owner, Make("▼", () => spin.PerformClick(SpinButtonItem.Previous)), offset + (fromRight ? 0 : ButtonWidth), fromRight, rightReserve);
+				Place(strip, button, Make("▲", () => spin.PerformClick(SpinButtonItem.Next)), offset + (fromRight ? ButtonWidth : 0), fromRight);
+				Place(strip, button, Make("▼", () => spin.PerformClick(SpinButtonItem.Previous)), offset + (fromRight ? 0 : ButtonWidth), fromRight);
 				return 2 * ButtonWidth;
 			}
 			StateEditorButton state = button as StateEditorButton;
@@ -73,7 +167,7 @@ namespace Infragistics.Win.UltraWinEditors
 					control.Text = Check(state);
 			};
 			int width = push != null && push.Width > 0 ? push.Width : System.Math.Max(ButtonWidth, System.Math.Min(owner.ClientSize.Width / 5, TextRenderer.MeasureText(control.Text, control.Font).Width + 2));
-			Place(owner, control, offset, fromRight, rightReserve, width);
+			Place(strip, button, control, offset, fromRight, width);
 			return width;
 		}
 
@@ -118,13 +212,35 @@ namespace Infragistics.Win.UltraWinEditors
 		}
 
 		/// <summary>Puts the control in the owner, its full height, anchored to the edge it is counted from.</summary>
-		private static void Place(Control owner, Button control, int offset, bool fromRight, int rightReserve, int width = ButtonWidth)
+		private static void Place(Strip strip, EditorButtonBase button, Button control, int offset, bool fromRight, int width = ButtonWidth)
 		{
-			int x = fromRight ? owner.ClientSize.Width - rightReserve - offset - width : offset;
+			Control owner = strip.Owner;
+			int x = fromRight ? owner.ClientSize.Width - strip.RightReserve - offset - width : offset;
 			control.Bounds = new Rectangle(x, 0, width, owner.ClientSize.Height);
 			control.Anchor = AnchorStyles.Top | (fromRight ? AnchorStyles.Right : AnchorStyles.Left);
 			owner.Controls.Add(control);
+			strip.Controls.Add(control);
 			control.BringToFront();
+			control.MouseEnter += (sender, e) => RaiseElementEvent(owner, "MouseEnterElement", button);
+			control.MouseLeave += (sender, e) => RaiseElementEvent(owner, "MouseLeaveElement", button);
+		}
+
+		/// <summary>
+		/// The mouse entering or leaving a button raises the owner's MouseEnterElement or MouseLeaveElement with a button element
+		/// whose context is the editor button (each editor declares these events as plain event fields).
+		/// </summary>
+		private static void RaiseElementEvent(Control owner, string name, EditorButtonBase button)
+		{
+			for (System.Type type = owner.GetType(); type != null; type = type.BaseType)
+			{
+				System.Reflection.FieldInfo field = type.GetField(name, Inner | System.Reflection.BindingFlags.DeclaredOnly);
+				if (field == null)
+					continue;
+				UIElementEventHandler handler = field.GetValue(owner) as UIElementEventHandler;
+				if (handler != null)
+					handler(owner, new UIElementEventArgs(new ButtonUIElement(null) { PrimaryContext = button }));
+				return;
+			}
 		}
 	}
 }

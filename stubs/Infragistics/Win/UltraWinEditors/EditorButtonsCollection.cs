@@ -37,11 +37,27 @@ namespace Infragistics.Win.UltraWinEditors
 				this.Add(button);
 		}
 
+		/// <summary>Raised after a button is added or removed, so the control shows its buttons anew.</summary>
+		internal event System.Action Changed;
+
 		protected override void InsertItem(int index, EditorButtonBase item)
 		{
 			base.InsertItem(index, item);
 			if (item != null)
 				item.Owner = this.owner;
+			this.Changed?.Invoke();
+		}
+
+		protected override void RemoveItem(int index)
+		{
+			base.RemoveItem(index);
+			this.Changed?.Invoke();
+		}
+
+		protected override void ClearItems()
+		{
+			base.ClearItems();
+			this.Changed?.Invoke();
 		}
 
 		/// <summary>Closes the dropped-down buttons of the collections.</summary>

@@ -93,7 +93,11 @@ namespace Infragistics.Win.UltraWinEditors
 				if (this.checkedListSettings == null)
 				{
 					this.checkedListSettings = new CheckedListSettings();
-					this.checkedListSettings.Changed = id => this.OnPropertyChanged(new Infragistics.Win.PropertyChangedEventArgs(new Infragistics.Shared.PropChangeInfo(this, PropertyID.CheckedListSettings, new Infragistics.Shared.PropChangeInfo(this.checkedListSettings, id))));
+					this.checkedListSettings.Changed = id =>
+					{
+						this.ShowCheckedText();
+						this.OnPropertyChanged(new Infragistics.Win.PropertyChangedEventArgs(new Infragistics.Shared.PropChangeInfo(this, PropertyID.CheckedListSettings, new Infragistics.Shared.PropChangeInfo(this.checkedListSettings, id))));
+					};
 				}
 				return this.checkedListSettings;
 			}
@@ -166,8 +170,53 @@ namespace Infragistics.Win.UltraWinEditors
 			}
 		}
 
+		/// <summary>Whether the list shows a check box by each item.</summary>
+		private bool ShowsCheckBoxes
+		{
+			get { return this.CheckedListSettings.CheckBoxStyle != CheckStyle.None; }
+		}
+
+		/// <summary>While the checks make the value, the text lists the checked items' texts, joined by the list separator.</summary>
+		private void ShowCheckedText()
+		{
+			if (this.ShowsCheckBoxes && this.CheckedListSettings.EditorValueSource == EditorWithComboValueSource.CheckedItems)
+			{
+				System.Collections.Generic.List<string> texts = new System.Collections.Generic.List<string>();
+				foreach (ValueListItem item in this.CheckedItems)
+					texts.Add(item.DisplayText);
+				base.Text = string.Join(this.CheckedListSettings.ListSeparatorResolved, texts);
+			}
+		}
+
+		/// <summary>The list shown dropped down with check boxes (null while it is closed).</summary>
+		private ContextMenuStrip checkList;
+
+		/// <summary>With check boxes the list drops down under the editor with a check box by each item; a click checks the item
+		/// (TriStateCheck: then makes it indeterminate) or unchecks it, and the list stays open for the next one.</summary>
+		private void ShowCheckList()
+		{
+			if (this.checkList != null || this.items.Count == 0)
+				return;
+			BindableValueList list = this.ValueList;
+			ContextMenuStrip menu = new ContextMenuStrip();
+			CheckedListDropDown.AddCheckItems(menu, this, new System.Drawing.Point(0, this.Height), this.ItemTexts(), i => this.items[i].CheckState, i =>
+			{
+				ValueListItem item = this.items[i];
+				item.CheckState = item.CheckState == CheckState.Unchecked ? CheckState.Checked
+					: item.CheckState == CheckState.Checked && this.CheckedListSettings.CheckBoxStyle == CheckStyle.TriStateCheck ? CheckState.Indeterminate : CheckState.Unchecked;
+			});
+			menu.Closed += (sender, args) =>
+			{
+				if (args.CloseReason != ToolStripDropDownCloseReason.ItemClicked)
+					this.checkList = null;
+			};
+			this.checkList = menu;
+			menu.Show(this, new System.Drawing.Point(0, this.Height));
+		}
+
 		private void OnItemCheckStateChanged(ValueListItem item)
 		{
+			this.ShowCheckedText();
 			this.valueList.OnCheckStateChanged(item);
 			if (this.ValueChanged != null)
 				this.ValueChanged(this, EventArgs.Empty);
@@ -374,9 +423,13 @@ namespace Infragistics.Win.UltraWinEditors
 		{
 			this.syncing = true;
 			base.Items.Clear();
-			foreach (ValueListItem item in this.items)
-				base.Items.Add(item.DisplayText ?? string.Empty);
-			base.SelectedIndex = this.selectedIndex;
+			// With check boxes the combo box's own list stays empty (so it never opens): the check list drops down instead.
+			if (!this.ShowsCheckBoxes)
+			{
+				foreach (ValueListItem item in this.items)
+					base.Items.Add(item.DisplayText ?? string.Empty);
+				base.SelectedIndex = this.selectedIndex;
+			}
 			this.syncing = false;
 		}
 
@@ -385,10 +438,20 @@ namespace Infragistics.Win.UltraWinEditors
 		{
 			this.SyncList();
 			base.OnMouseDown(e);
+			if (this.ShowsCheckBoxes && e.Button == MouseButtons.Left)
+				this.ShowCheckList();
 		}
 
 		protected override void OnKeyDown(KeyEventArgs e)
 		{
+			// F4 or Alt+Down drops the check list down.
+			if (this.ShowsCheckBoxes && (e.KeyCode == Keys.F4 || (e.Alt && e.KeyCode == Keys.Down)))
+			{
+				this.SyncList();
+				this.ShowCheckList();
+				e.Handled = true;
+				return;
+			}
 			if (this.autoSuggest.KeyDown(e.KeyCode))
 			{
 				e.Handled = true;

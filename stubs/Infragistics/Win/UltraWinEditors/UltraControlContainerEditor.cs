@@ -47,11 +47,8 @@ namespace Infragistics.Win.UltraWinEditors
 		{
 			if (bounds.Width <= 0 || bounds.Height <= 0)
 				return;
-			// Without a property name of its own the rendering control takes the value where the editing control does, if it has that property.
-			string propertyName = this.RenderingControlPropertyName;
-			if (string.IsNullOrEmpty(propertyName) && !string.IsNullOrEmpty(this.EditingControlPropertyName) && TypeDescriptor.GetProperties(this.renderingControl)[this.EditingControlPropertyName] != null)
-				propertyName = this.EditingControlPropertyName;
-			SetValue(this.renderingControl, propertyName, value, text);
+			SetValue(this.renderingControl, this.RenderingPropertyName, value, text);
+			this.measuredValue = null;
 			// A control lower than it was designed leaves out its text under Mono: it is drawn at its
 			// designed height and the cell shows its middle (a control over twice the cell's height: its top lines).
 			int height = System.Math.Max(bounds.Height, this.renderingControl.Height);
@@ -61,6 +58,36 @@ namespace Infragistics.Win.UltraWinEditors
 				DrawControl(this.renderingControl, bitmap, new Rectangle(0, 0, bounds.Width, height));
 				graphics.DrawImage(bitmap, bounds, new Rectangle(0, height > 2 * bounds.Height ? 0 : (height - bounds.Height) / 2, bounds.Width, bounds.Height), GraphicsUnit.Pixel);
 			}
+		}
+
+		/// <summary>Without a property name of its own the rendering control takes the value where the editing control does, if it has that property.</summary>
+		private string RenderingPropertyName
+		{
+			get
+			{
+				string propertyName = this.RenderingControlPropertyName;
+				if (string.IsNullOrEmpty(propertyName) && !string.IsNullOrEmpty(this.EditingControlPropertyName) && TypeDescriptor.GetProperties(this.renderingControl)[this.EditingControlPropertyName] != null)
+					propertyName = this.EditingControlPropertyName;
+				return propertyName;
+			}
+		}
+
+		private object measuredValue;
+		private int measuredHeight;
+
+		/// <summary>The height the rendering control needs to show the value: its own height, or where it is a grid, at least that of the rows the value gives it (kept for the value last measured).</summary>
+		internal int GetRenderingHeight(object value, string text)
+		{
+			Infragistics.Win.UltraWinGrid.UltraGrid grid = this.renderingControl as Infragistics.Win.UltraWinGrid.UltraGrid;
+			if (grid == null)
+				return this.renderingControl.Height;
+			if (this.measuredValue == null || !ReferenceEquals(value, this.measuredValue))
+			{
+				SetValue(grid, this.RenderingPropertyName, value, text);
+				this.measuredValue = value;
+				this.measuredHeight = grid.ContentHeight;
+			}
+			return System.Math.Max(grid.Height, this.measuredHeight);
 		}
 
 		/// <summary>Draws the control and then its children over it, each at its place.</summary>

@@ -16,7 +16,7 @@ namespace Infragistics.Win.UltraWinEditors
 
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
-		private bool isNull;
+		private bool isNull, settingValue;
 
 		/// <summary>The date; null (or DBNull) empties the editor (the picker keeps its last date underneath). A change raises ValueChanged.</summary>
 		public new object Value
@@ -24,24 +24,88 @@ namespace Infragistics.Win.UltraWinEditors
 			get { return this.isNull ? null : (object)base.Value; }
 			set
 			{
-				if (value == null || value is DBNull)
+				this.settingValue = true;
+				try
 				{
-					if (!this.isNull)
+					if (value == null || value is DBNull)
 					{
-						this.isNull = true;
-						this.OnValueChanged(EventArgs.Empty);
+						if (!this.isNull)
+						{
+							this.isNull = true;
+							this.OnValueChanged(EventArgs.Empty);
+						}
+						return;
 					}
-					return;
+					bool wasNull = this.isNull;
+					this.isNull = false;
+					// A date outside MinDate..MaxDate is held at the nearest bound (the picker would throw).
+					DateTime date = Convert.ToDateTime(value);
+					DateTime previous = base.Value;
+					base.Value = date < this.MinDate ? this.MinDate : date > this.MaxDate ? this.MaxDate : date;
+					if (wasNull && previous == base.Value)
+						this.OnValueChanged(EventArgs.Empty);
 				}
-				bool wasNull = this.isNull;
-				this.isNull = false;
-				// A date outside MinDate..MaxDate is held at the nearest bound (the picker would throw).
-				DateTime date = Convert.ToDateTime(value);
-				DateTime previous = base.Value;
-				base.Value = date < this.MinDate ? this.MinDate : date > this.MaxDate ? this.MaxDate : date;
-				if (wasNull && previous == base.Value)
-					this.OnValueChanged(EventArgs.Empty);
+				finally
+				{
+					this.settingValue = false;
+				}
 			}
+		}
+
+		/// <summary>A date the user picks or types (the picker's own change) fills an empty editor again; every change redraws it.</summary>
+		protected override void OnValueChanged(EventArgs eventargs)
+		{
+			if (!this.settingValue)
+				this.isNull = false;
+			this.Invalidate();
+			base.OnValueChanged(eventargs);
+		}
+
+		/// <summary>
+		/// The picker draws its face moved right of the left editor buttons, clipped before the right ones, and its own drop-down
+		/// button where it is; with no date (a null Value) its text area is left empty.
+		/// </summary>
+		protected override void OnPaint(PaintEventArgs e)
+		{
+			int left, right;
+			EditorButtonStrip.Taken(this, out left, out right);
+			if (left == 0 && !this.isNull)
+			{
+				base.OnPaint(e);
+				return;
+			}
+			int arrow = SystemInformation.VerticalScrollBarWidth + 2;
+			System.Drawing.Rectangle text = System.Drawing.Rectangle.FromLTRB(left, 0, this.ClientSize.Width - arrow - right, this.ClientSize.Height);
+			System.Drawing.Rectangle drop = System.Drawing.Rectangle.FromLTRB(this.ClientSize.Width - arrow, 0, this.ClientSize.Width, this.ClientSize.Height);
+			System.Drawing.Graphics g = e.Graphics;
+			System.Drawing.Drawing2D.GraphicsState state = g.Save();
+			g.SetClip(text, System.Drawing.Drawing2D.CombineMode.Intersect);
+			g.TranslateTransform(left, 0);
+			base.OnPaint(new PaintEventArgs(g, this.ClientRectangle));
+			g.Restore(state);
+			if (this.isNull)
+				using (System.Drawing.SolidBrush back = new System.Drawing.SolidBrush(this.BackColor == System.Drawing.SystemColors.Control ? System.Drawing.SystemColors.Window : this.BackColor))
+					g.FillRectangle(back, System.Drawing.Rectangle.Intersect(text, System.Drawing.Rectangle.Inflate(this.ClientRectangle, -2, -2)));
+			state = g.Save();
+			g.SetClip(drop, System.Drawing.Drawing2D.CombineMode.Intersect);
+			base.OnPaint(new PaintEventArgs(g, drop));
+			g.Restore(state);
+		}
+
+		/// <summary>
+		/// A press on the face moved right of the left buttons reaches the picker where it drew that date part; a press on the
+		/// picker's own arrow drops its calendar down only through DropDown (BeforeDropDown can cancel it).
+		/// </summary>
+		protected override void OnMouseDown(MouseEventArgs e)
+		{
+			int left, right;
+			EditorButtonStrip.Taken(this, out left, out right);
+			bool onArrow = e.X >= this.ClientSize.Width - SystemInformation.VerticalScrollBarWidth - 2;
+			if (onArrow && e.Button == MouseButtons.Left && !this.DropDown())
+				return;
+			if (left > 0 && !onArrow)
+				e = new MouseEventArgs(e.Button, e.Clicks, e.X - left, e.Y, e.Delta);
+			base.OnMouseDown(e);
 		}
 
 		public DateTime DateTime

@@ -151,6 +151,13 @@ namespace Infragistics.Win.UltraWinEditors
 			this.ButtonsRight.Owner = this;
 		}
 
+		/// <summary>The editor buttons show on the control once it is made (the right ones before its up-down arrows).</summary>
+		protected override void OnHandleCreated(EventArgs e)
+		{
+			base.OnHandleCreated(e);
+			EditorButtonStrip.Show(this, this.ButtonsLeft, this.ButtonsRight, SystemInformation.VerticalScrollBarWidth);
+		}
+
 		private EditorWithMask maskEditor;
 
 		/// <summary>The control's editor: its value is the number.</summary>

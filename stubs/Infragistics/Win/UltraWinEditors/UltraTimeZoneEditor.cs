@@ -9,6 +9,13 @@ namespace Infragistics.Win.UltraWinEditors
 	{
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
+
+		/// <summary>The editor buttons show on the control once it is made.</summary>
+		protected override void OnHandleCreated(EventArgs e)
+		{
+			base.OnHandleCreated(e);
+			EditorButtonStrip.Show(this, this.ButtonsLeft, this.ButtonsRight, SystemInformation.VerticalScrollBarWidth);
+		}
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 		private readonly TimeZoneEditor editor = new TimeZoneEditor();
 

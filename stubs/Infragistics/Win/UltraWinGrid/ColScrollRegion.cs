@@ -4,8 +4,8 @@ namespace Infragistics.Win.UltraWinGrid
 	public class ColScrollRegion
 	{
 		internal UltraGrid Grid { get; set; }
-		/// <summary>The stand-in grid does not scroll its columns: the region starts at 0.</summary>
-		public int Left { get { return 0; } }
+		/// <summary>How far the grid's cells are scrolled sideways.</summary>
+		public int Left { get { return this.Grid == null ? 0 : this.Grid.HorizontalScrollOffset; } }
 		public int Width { get { return this.Grid == null ? 0 : this.Grid.Width; } }
 		public int Height { get { return this.Grid == null ? 0 : this.Grid.Height; } }
 		public int GetClientWidth(RowScrollRegion rowScrollRegion)
@@ -16,12 +16,15 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			return this.Grid == null ? 0 : this.Grid.ClientSize.Height;
 		}
-		/// <summary>The stand-in grid shows all its columns: nothing to scroll.</summary>
+		/// <summary>Scrolls the grid's cells sideways so that the column shows.</summary>
 		public void ScrollColIntoView(UltraGridColumn column)
 		{
+			this.ScrollColIntoView(column, false);
 		}
 		public void ScrollColIntoView(UltraGridColumn column, bool leftAlign)
 		{
+			if (this.Grid != null && column != null)
+				this.Grid.ScrollColumnIntoView(column, leftAlign);
 		}
 	}
 }

@@ -23,6 +23,12 @@ namespace Infragistics.Win.UltraWinGrid
 			return this.LogicalOperator != FilterLogicalOperator.Or;
 		}
 
+		/// <summary>The operator the filter row cell applies, where the user picked one from its operator drop-down.</summary>
+		internal FilterComparisionOperator? FilterRowOperator { get; set; }
+
+		/// <summary>The text typed in the filter row cell that its evaluation trigger has not applied yet (null when none).</summary>
+		internal string PendingOperandText { get; set; }
+
 		public UltraGridColumn Column { get; private set; }
 		public FilterLogicalOperator LogicalOperator { get; set; }
 		public FilterConditionsCollection FilterConditions { get; } = new FilterConditionsCollection();

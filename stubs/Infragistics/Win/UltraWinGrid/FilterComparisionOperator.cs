@@ -16,6 +16,11 @@ namespace Infragistics.Win.UltraWinGrid
 		Contains,
 		StartsWith,
 		EndsWith,
-		Custom
+		Custom,
+		NotLike,
+		DoesNotMatch,
+		DoesNotStartWith,
+		DoesNotEndWith,
+		DoesNotContain
 	}
 }

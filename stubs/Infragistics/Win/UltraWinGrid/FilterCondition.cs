@@ -29,7 +29,7 @@ namespace Infragistics.Win.UltraWinGrid
 
 		public FilterComparisionOperator ComparisionOperator { get; set; }
 
-		/// <summary>Whether the row's value in the column passes this condition: equality and order compare numbers, dates and text (text without case); Like takes * and ? wildcards, Match a regular expression; Custom leaves the decision to derived conditions.</summary>
+		/// <summary>Whether the row's value in the column passes this condition: equality and order compare numbers, dates and text (text without case); Like takes * and ? wildcards, Match a regular expression, the Not/DoesNot operators pass what theirs refuse; Custom leaves the decision to derived conditions.</summary>
 		public virtual bool MeetsCriteria(UltraGridRow row)
 		{
 			UltraGridColumn column = this.Column ?? this.OwnerColumn;
@@ -50,6 +50,16 @@ namespace Infragistics.Win.UltraWinGrid
 			string compareText = compareValue.ToString();
 			switch (op)
 			{
+				case FilterComparisionOperator.NotLike:
+					return !Matches(value, FilterComparisionOperator.Like, compareValue);
+				case FilterComparisionOperator.DoesNotMatch:
+					return !Matches(value, FilterComparisionOperator.Match, compareValue);
+				case FilterComparisionOperator.DoesNotStartWith:
+					return !Matches(value, FilterComparisionOperator.StartsWith, compareValue);
+				case FilterComparisionOperator.DoesNotEndWith:
+					return !Matches(value, FilterComparisionOperator.EndsWith, compareValue);
+				case FilterComparisionOperator.DoesNotContain:
+					return !Matches(value, FilterComparisionOperator.Contains, compareValue);
 				case FilterComparisionOperator.Contains:
 					return text.IndexOf(compareText, StringComparison.OrdinalIgnoreCase) >= 0;
 				case FilterComparisionOperator.StartsWith:

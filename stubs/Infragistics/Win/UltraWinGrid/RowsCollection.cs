@@ -30,6 +30,73 @@ namespace Infragistics.Win.UltraWinGrid
 			this.childList = childList;
 		}
 
+		/// <summary>The rows of one group: the items of the band's rows (source) that have the group's value, in their order; grouped again where the band has more group-by columns.</summary>
+		internal RowsCollection(UltraGridGroupByRow parentRow, RowsCollection source, IList items, int groupLevel)
+		{
+			this.grid = source.grid;
+			this.band = source.Band;
+			this.ParentRow = parentRow;
+			this.childList = items;
+			this.GroupSource = source;
+			this.GroupLevel = groupLevel;
+		}
+
+		internal UltraGrid Grid
+		{
+			get { return this.grid; }
+		}
+
+		/// <summary>For the rows of a group, the band's rows collection that holds the group's rows (null otherwise).</summary>
+		internal RowsCollection GroupSource { get; private set; }
+
+		/// <summary>How many group-by columns group the rows above this collection (0 for a band's rows).</summary>
+		internal int GroupLevel { get; private set; }
+
+		/// <summary>The group-by rows this collection shows instead of its data rows (null where it is not grouped); a group's rows get theirs when made.</summary>
+		internal List<UltraGridRow> GroupByRowList;
+		private string groupKey;
+
+		/// <summary>The group-by rows where the band is grouped (OutlookGroupBy view, group-by columns), made again when the grouping, the sort or the list changes.</summary>
+		private List<UltraGridRow> GroupRows
+		{
+			get
+			{
+				if (this.GroupSource != null)
+					return this.GroupByRowList;
+				string key = UltraGridGroupByRow.GroupingKey(this);
+				if (key == null && this.GroupByRowList != null)
+				{
+					// No longer grouped: the data rows are this collection's again.
+					foreach (UltraGridRow row in this.rows.Values)
+						row.ParentCollection = this;
+					this.GroupByRowList = null;
+				}
+				if (key != null && key != this.groupKey)
+				{
+					List<UltraGridRow> previous = this.GroupByRowList;
+					this.groupKey = key;
+					this.GroupByRowList = UltraGridGroupByRow.Group(this, this, this.SortedList, 0, previous);
+					UltraGridGroupByRow.Initialize(this.GroupByRowList);
+				}
+				this.groupKey = key;
+				return this.GroupByRowList;
+			}
+		}
+
+		/// <summary>The data rows, also those under group-by rows.</summary>
+		internal IEnumerable<UltraGridRow> DataRows()
+		{
+			foreach (UltraGridRow row in this)
+			{
+				UltraGridGroupByRow group = row as UltraGridGroupByRow;
+				if (group == null)
+					yield return row;
+				else
+					foreach (UltraGridRow inner in group.Rows.DataRows())
+						yield return inner;
+			}
+		}
+
 		internal UltraGridBand Band
 		{
 			get { return this.band ?? this.grid.DisplayLayout.Bands[0]; }
@@ -42,6 +109,14 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			get { return this.band == null ? this.grid.List : this.childList; }
 		}
+
+		/// <summary>The column filters of these rows alone, which apply where the band filters sibling rows only.</summary>
+		internal ColumnFiltersCollection SiblingColumnFilters
+		{
+			get { return this.siblingColumnFilters ?? (this.siblingColumnFilters = new ColumnFiltersCollection(this.Band)); }
+		}
+
+		private ColumnFiltersCollection siblingColumnFilters;
 
 		/// <summary>The row of the band's filter cells.</summary>
 		public UltraGridRow FilterRow
@@ -89,12 +164,12 @@ namespace Infragistics.Win.UltraWinGrid
 
 		public int Count
 		{
-			get { return this.List == null ? 0 : this.List.Count; }
+			get { return this.GroupRows != null ? this.GroupRows.Count : this.List == null ? 0 : this.List.Count; }
 		}
 
 		public UltraGridRow this[int index]
 		{
-			get { return this.GetRow(this.SortedList[index]); }
+			get { return this.GroupRows != null ? this.GroupRows[index] : this.GetRow(this.SortedList[index]); }
 		}
 
 		private List<object> sortedItems;
@@ -107,7 +182,7 @@ namespace Infragistics.Win.UltraWinGrid
 			{
 				IList list = this.List;
 				UltraGridBand band = this.Band;
-				if (list == null || band.SortedColumns.Count == 0 || this.grid == null || this.grid.SortsExternally(band))
+				if (list == null || band.SortedColumns.Count == 0 || this.grid == null || this.grid.SortsExternally(band) || this.GroupSource != null)
 					return list;
 				string key = band.SortedColumns.Version + "/" + this.grid.ListVersion + "/" + list.Count;
 				if (this.sortedItems != null && key == this.sortedKey)
@@ -119,7 +194,7 @@ namespace Infragistics.Win.UltraWinGrid
 				foreach (UltraGridColumn column in band.SortedColumns)
 				{
 					UltraGridColumn sortColumn = column;
-					System.Func<object, object> value = item => this.GetRow(item).Cells[sortColumn].Value;
+					System.Func<object, object> value = item => this.FindRow(item).Cells[sortColumn].Value;
 					IComparer<object> comparer = Comparer<object>.Create(CompareValues);
 					bool descending = column.SortIndicator == SortIndicator.Descending;
 					ordered = ordered == null
@@ -146,6 +221,8 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The row's position in the collection's order.</summary>
 		internal int IndexOf(UltraGridRow row)
 		{
+			if (this.GroupRows != null)
+				return this.GroupRows.IndexOf(row);
 			IList list = this.SortedList;
 			return list == null ? -1 : list.IndexOf(row.ListObject);
 		}
@@ -155,6 +232,8 @@ namespace Infragistics.Win.UltraWinGrid
 			this.rows.Clear();
 			this.templateAddRow = null;
 			this.sortedItems = null;
+			this.GroupByRowList = null;
+			this.groupKey = null;
 		}
 
 		/// <summary>The next use of TemplateAddRow makes a new empty add row.</summary>
@@ -165,6 +244,8 @@ namespace Infragistics.Win.UltraWinGrid
 
 		public RowEnumerator GetEnumerator()
 		{
+			if (this.GroupRows != null)
+				return new RowEnumerator(new List<UltraGridRow>(this.GroupRows).GetEnumerator());
 			List<UltraGridRow> current = new List<UltraGridRow>();
 			IList list = this.SortedList;
 			if (list != null)
@@ -193,7 +274,16 @@ namespace Infragistics.Win.UltraWinGrid
 			return item == null ? null : this.GetRow(item);
 		}
 
+		/// <summary>The row of the item, now in this collection (a group's rows are the band's rows).</summary>
 		private UltraGridRow GetRow(object listObject)
+		{
+			UltraGridRow row = (this.GroupSource ?? this).FindRow(listObject);
+			row.ParentCollection = this;
+			return row;
+		}
+
+		/// <summary>The row of the item (made on first use, in this collection).</summary>
+		internal UltraGridRow FindRow(object listObject)
 		{
 			DataRowView view = listObject as DataRowView;
 			object key = view != null ? view.Row : listObject;
@@ -208,10 +298,10 @@ namespace Infragistics.Win.UltraWinGrid
 			return row;
 		}
 
-		/// <summary>Rows here are data rows; the stand-in grid does not group rows.</summary>
+		/// <summary>Whether the rows are group-by rows (the band is grouped in an OutlookGroupBy view).</summary>
 		public bool IsGroupByRows
 		{
-			get { return false; }
+			get { return this.GroupRows != null; }
 		}
 
 		public SummaryValuesCollection SummaryValues { get { return this.summaryValues ?? (this.summaryValues = new SummaryValuesCollection(this)); } }

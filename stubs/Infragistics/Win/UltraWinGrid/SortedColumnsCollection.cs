@@ -1,6 +1,7 @@
 // Stand-in for the vendor control library (not its code): the columns a grid band is sorted or grouped by.
 using System.Collections;
 using System.Collections.Generic;
+using System.Linq;
 
 namespace Infragistics.Win.UltraWinGrid
 {
@@ -24,16 +25,24 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.columns[index]; }
 		}
 
-		/// <summary>Adds the band's column with that key; its SortIndicator and IsGroupByColumn keep the given order and grouping.</summary>
+		/// <summary>Adds the band's column with that key; its SortIndicator and IsGroupByColumn keep the given order and grouping. Group-by columns come before the other sorted columns (the rows sort by them first); the grid shows the change.</summary>
 		public int Add(string key, bool descending, bool groupBy)
 		{
 			UltraGridColumn column = this.band.Columns[key];
 			column.SortIndicator = descending ? SortIndicator.Descending : SortIndicator.Ascending;
 			column.IsGroupByColumn = groupBy;
 			this.columns.Remove(column);
-			this.columns.Add(column);
+			int index = groupBy ? this.columns.Count(c => c.IsGroupByColumn) : this.columns.Count;
+			this.columns.Insert(index, column);
 			this.Version++;
-			return this.columns.Count - 1;
+			this.InvalidateGrid();
+			return index;
+		}
+
+		private void InvalidateGrid()
+		{
+			if (this.band.Layout != null && this.band.Layout.Grid != null)
+				this.band.Layout.Grid.Invalidate();
 		}
 
 		public bool Contains(UltraGridColumn column)
@@ -58,7 +67,9 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			if (this.columns.Remove(column))
 				column.SortIndicator = SortIndicator.None;
+			column.IsGroupByColumn = false;
 			this.Version++;
+			this.InvalidateGrid();
 		}
 
 		/// <summary>Counts changes of the sort, so the rows know to sort again.</summary>
@@ -77,8 +88,11 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			foreach (UltraGridColumn column in this.columns)
 				column.SortIndicator = SortIndicator.None;
+			foreach (UltraGridColumn column in this.columns)
+				column.IsGroupByColumn = false;
 			this.columns.Clear();
 			this.Version++;
+			this.InvalidateGrid();
 		}
 
 		public IEnumerator<UltraGridColumn> GetEnumerator()

@@ -26,7 +26,8 @@ namespace Infragistics.Win.UltraWinGrid
 			{
 				SummarySettings settings = this.SummarySettings;
 				UltraGridBand band = this.ParentRows.Band;
-				List<UltraGridRow> rows = this.ParentRows.Cast<UltraGridRow>().Where(r => !r.HiddenResolved).ToList();
+				// Grouped rows are summed over the data rows under their group-by rows.
+				List<UltraGridRow> rows = this.ParentRows.DataRows().Where(r => !r.HiddenResolved).ToList();
 				if (settings.SummaryType == SummaryType.Formula)
 				{
 					UltraGrid grid = band.Layout == null ? null : band.Layout.Grid;

@@ -30,7 +30,7 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		/// <summary>Where the summary is shown: its own display area unless Default, else the band's or the layout's override (where set), else the bottom.</summary>
-		private SummaryDisplayAreas GetDisplayArea(SummarySettings settings)
+		internal SummaryDisplayAreas GetDisplayArea(SummarySettings settings)
 		{
 			if (settings.SummaryDisplayArea != SummaryDisplayAreas.Default)
 				return settings.SummaryDisplayArea;
@@ -48,6 +48,12 @@ namespace Infragistics.Win.UltraWinGrid
 		/// </summary>
 		internal List<List<SummaryValue>> GetLines(bool top)
 		{
+			return this.GetLines(top ? SummaryDisplayAreas.Top | SummaryDisplayAreas.TopFixed : SummaryDisplayAreas.Bottom | SummaryDisplayAreas.BottomFixed);
+		}
+
+		/// <summary>The summary lines of the summaries shown in one of the areas (a group's footer: GroupByRowsFooter).</summary>
+		internal List<List<SummaryValue>> GetLines(SummaryDisplayAreas areas)
+		{
 			List<List<SummaryValue>> lines = new List<List<SummaryValue>>();
 			if (this.rows == null || this.rows.Band.Summaries.Count == 0)
 				return lines;
@@ -60,7 +66,7 @@ namespace Infragistics.Win.UltraWinGrid
 			foreach (SummaryValue value in this.values)
 			{
 				SummaryDisplayAreas area = this.GetDisplayArea(value.SummarySettings);
-				if ((area & (top ? SummaryDisplayAreas.Top | SummaryDisplayAreas.TopFixed : SummaryDisplayAreas.Bottom | SummaryDisplayAreas.BottomFixed)) == 0)
+				if ((area & areas) == 0)
 					continue;
 				UltraGridColumn column = this.GetPositionColumn(value.SummarySettings, shown);
 				if (column == null || !shown.Contains(column))

@@ -75,6 +75,9 @@ namespace Infragistics.Win.UltraWinGrid
 				return;
 			UltraGridRow row = this.Rows[index];
 			row.Cells[member].Value = checkState == System.Windows.Forms.CheckState.Checked;
+			// While the checks make the value, the text lists the checked rows.
+			if (this.ChecksMakeValue)
+				this.Text = string.Join(this.CheckedListSettings.ListSeparatorResolved, System.Linq.Enumerable.Select(System.Linq.Enumerable.Where(System.Linq.Enumerable.Range(0, this.Rows.Count), i => this.GetCheckState(i) == System.Windows.Forms.CheckState.Checked), i => this.RowText(this.Rows[i])));
 			if (this.CheckStateChanged != null)
 				this.CheckStateChanged(this, new Infragistics.Win.EditorCheckedListSettings.CheckStateChangedEventArgs(row));
 			if (this.ChecksMakeValue && this.ValueChanged != null)
@@ -152,6 +155,8 @@ namespace Infragistics.Win.UltraWinGrid
 				this.selectedRow = null;
 				bool isList = value == null || value is System.Collections.IList || value is IListSource;
 				this.list.DataSource = isList ? value : new System.Collections.ArrayList(new System.Collections.Generic.List<object>(System.Linq.Enumerable.Cast<object>((System.Collections.IEnumerable)value)));
+				if (this.rowList != null && this.rowList.Visible)
+					this.FillRowList();
 			}
 		}
 
@@ -235,6 +240,15 @@ namespace Infragistics.Win.UltraWinGrid
 
 		protected override void OnKeyDown(System.Windows.Forms.KeyEventArgs e)
 		{
+			// While the row list is down, the up and down keys select the row above or below.
+			if (this.rowList != null && this.rowList.Visible && (e.KeyCode == System.Windows.Forms.Keys.Up || e.KeyCode == System.Windows.Forms.Keys.Down) && this.rowList.Items.Count > 0)
+			{
+				int index = Math.Max(0, Math.Min(this.rowList.Items.Count - 1, this.rowList.SelectedIndex + (e.KeyCode == System.Windows.Forms.Keys.Down ? 1 : -1)));
+				this.rowList.SelectedIndex = index;
+				this.SelectedRow = this.Rows[index];
+				e.Handled = true;
+				return;
+			}
 			if (this.autoSuggest.KeyDown(e.KeyCode))
 				e.Handled = true;
 			else
@@ -249,7 +263,7 @@ namespace Infragistics.Win.UltraWinGrid
 
 		protected override bool IsInputKey(System.Windows.Forms.Keys keyData)
 		{
-			return (this.autoSuggest.IsShown && (keyData == System.Windows.Forms.Keys.Up || keyData == System.Windows.Forms.Keys.Down || keyData == System.Windows.Forms.Keys.Enter)) || base.IsInputKey(keyData);
+			return ((this.autoSuggest.IsShown || (this.rowList != null && this.rowList.Visible)) && (keyData == System.Windows.Forms.Keys.Up || keyData == System.Windows.Forms.Keys.Down || keyData == System.Windows.Forms.Keys.Enter)) || base.IsInputKey(keyData);
 		}
 
 		/// <summary>Until EndInit the list keeps a data source set and binds it then (after the designer's bands are in place).</summary>
@@ -294,12 +308,62 @@ namespace Infragistics.Win.UltraWinGrid
 				base.OnMouseDown(e);
 				return;
 			}
-			System.Windows.Forms.ContextMenuStrip menu = new System.Windows.Forms.ContextMenuStrip();
-			foreach (UltraGridRow row in this.Rows)
+			this.ShowList();
+		}
+
+		/// <summary>The list PerformAction drops down: under the combo on its form, leaving the keyboard to the combo (its text takes typing, the arrow keys pick rows).</summary>
+		private System.Windows.Forms.ListBox rowList;
+
+		private void ShowRowList()
+		{
+			System.Windows.Forms.Form form = this.FindForm();
+			if (this.rowList == null)
 			{
-				UltraGridRow picked = row;
-				menu.Items.Add(Convert.ToString(ItemMember(row.ListObject, this.DisplayMember)), null, (sender, args) => { this.SelectedRow = picked; this.Invalidate(); this.PerformAction(UltraComboAction.CloseDropdown); });
+				this.rowList = new System.Windows.Forms.ListBox { TabStop = false, IntegralHeight = false };
+				this.rowList.MouseDown += (sender, e) =>
+				{
+					int index = this.rowList.IndexFromPoint(e.Location);
+					if (index >= 0 && index < this.Rows.Count)
+						this.SelectedRow = this.Rows[index];
+					this.PerformAction(UltraComboAction.CloseDropdown);
+					this.Focus();
+				};
 			}
+			if (this.rowList.Parent != form)
+				form.Controls.Add(this.rowList);
+			this.IsDroppedDown = true;
+			this.FillRowList();
+		}
+
+		/// <summary>Lists the rows' display texts under the combo (the list hides while there are none).</summary>
+		private void FillRowList()
+		{
+			System.Windows.Forms.Form form = this.rowList.FindForm();
+			this.rowList.Items.Clear();
+			foreach (UltraGridRow row in this.Rows)
+				this.rowList.Items.Add(this.RowText(row));
+			this.rowList.Font = this.Font;
+			System.Drawing.Point at = form.PointToClient(this.PointToScreen(new System.Drawing.Point(0, this.Height)));
+			this.rowList.Bounds = new System.Drawing.Rectangle(at.X, at.Y, Math.Max(this.Width, this.DropDownWidth), Math.Min(8, Math.Max(1, this.Rows.Count)) * this.rowList.ItemHeight + 4);
+			this.rowList.Visible = this.Rows.Count > 0;
+			this.rowList.BringToFront();
+		}
+
+		/// <summary>The list shown dropped down (null while it is closed).</summary>
+		private System.Windows.Forms.ContextMenuStrip listMenu;
+
+		/// <summary>Drops the list of the rows' display texts down under the combo; picking one selects its row.</summary>
+		private void ShowList()
+		{
+			System.Windows.Forms.ContextMenuStrip menu = new System.Windows.Forms.ContextMenuStrip();
+			if (!string.IsNullOrEmpty(this.CheckedListSettings.CheckStateMember))
+				this.AddCheckItems(menu);
+			else
+				foreach (UltraGridRow row in this.Rows)
+				{
+					UltraGridRow picked = row;
+					menu.Items.Add(Convert.ToString(ItemMember(row.ListObject, this.DisplayMember)), null, (sender, args) => { this.SelectedRow = picked; this.Invalidate(); this.PerformAction(UltraComboAction.CloseDropdown); });
+				}
 			// The list is dropped down while the menu shows; its closing (after a pick, or dismissed) raises AfterCloseUp.
 			menu.Closed += (sender, args) =>
 			{
@@ -307,6 +371,7 @@ namespace Infragistics.Win.UltraWinGrid
 					this.PerformAction(UltraComboAction.CloseDropdown);
 			};
 			this.IsDroppedDown = true;
+			this.listMenu = menu;
 			menu.Show(this, new System.Drawing.Point(0, this.Height));
 		}
 
@@ -315,18 +380,49 @@ namespace Infragistics.Win.UltraWinGrid
 			base.OnTextChanged(e);
 			this.Invalidate();
 		}
+
+		/// <summary>With a CheckStateMember the list shows a check box for each row: a click checks or unchecks the row and the list stays open for the next one.</summary>
+		private void AddCheckItems(System.Windows.Forms.ContextMenuStrip menu)
+		{
+			System.Collections.Generic.List<string> texts = new System.Collections.Generic.List<string>();
+			foreach (UltraGridRow row in this.Rows)
+				texts.Add(this.RowText(row));
+			Infragistics.Win.CheckedListDropDown.AddCheckItems(menu, this, new System.Drawing.Point(0, this.Height), texts, this.GetCheckState,
+				i => this.SetCheckState(i, this.GetCheckState(i) == System.Windows.Forms.CheckState.Checked ? System.Windows.Forms.CheckState.Unchecked : System.Windows.Forms.CheckState.Checked));
+		}
+
+		/// <summary>The row's display text: its DisplayMember (the ValueMember when none is set) cell.</summary>
+		private string RowText(UltraGridRow row)
+		{
+			string member = string.IsNullOrEmpty(this.DisplayMember) ? this.ValueMember : this.DisplayMember;
+			return Convert.ToString(!string.IsNullOrEmpty(member) && row.Band.Columns.Exists(member) ? row.Cells[member].Value : ItemMember(row.ListObject, member));
+		}
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 		/// <summary>Lists the member of the data source (a data set's table) as the combo's rows.</summary>
 		public void SetDataBinding(object dataSource, string dataMember)
 		{
 			this.DataSource = dataSource is System.Data.DataSet && !string.IsNullOrEmpty(dataMember) ? ((System.Data.DataSet)dataSource).Tables[dataMember] : dataSource;
 		}
-		/// <summary>The stand-in combo has no list window: dropped down is only a state PerformAction changes (closing it raises AfterCloseUp).</summary>
+		/// <summary>Whether the list is dropped down (by the arrow or PerformAction); closing it raises AfterCloseUp.</summary>
 		public bool IsDroppedDown { get; private set; }
+		/// <summary>Dropdown shows the list (on a combo on screen), CloseDropdown and Enter close it.</summary>
 		public bool PerformAction(UltraComboAction action)
 		{
+			if (action == UltraComboAction.Dropdown && !this.IsDroppedDown && this.FindForm() != null && this.Visible)
+			{
+				this.ShowRowList();
+				return true;
+			}
 			bool wasDroppedDown = this.IsDroppedDown;
 			this.IsDroppedDown = action == UltraComboAction.Dropdown;
+			if (!this.IsDroppedDown && this.listMenu != null)
+			{
+				System.Windows.Forms.ContextMenuStrip menu = this.listMenu;
+				this.listMenu = null;
+				menu.Close();
+			}
+			if (!this.IsDroppedDown && this.rowList != null)
+				this.rowList.Visible = false;
 			if (wasDroppedDown && !this.IsDroppedDown && this.AfterCloseUp != null)
 				this.AfterCloseUp(this, EventArgs.Empty);
 			return true;

@@ -157,10 +157,15 @@ namespace Infragistics.Win.UltraWinGrid
 				this.RowSelected(this, new RowSelectedEventArgs { Row = this.rows[index] });
 		}
 
-		/// <summary>The stand-in's drop-down never opens.</summary>
-		public bool IsDroppedDown
+		/// <summary>Whether the list of a grid cell whose value list this is shows dropped down.</summary>
+		public bool IsDroppedDown { get; private set; }
+
+		/// <summary>Follows the list a grid cell shows the rows in while the cell is edited: dropped down between its DropDown and DropDownClosed (or its end).</summary>
+		internal void WatchList(System.Windows.Forms.ComboBox list)
 		{
-			get { return false; }
+			list.DropDown += (sender, e) => this.IsDroppedDown = true;
+			list.DropDownClosed += (sender, e) => this.IsDroppedDown = false;
+			list.Disposed += (sender, e) => this.IsDroppedDown = false;
 		}
 
 		void IValueList.Activate(IValueListOwner owner)

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a data grid: binds to a list (columns from its fields, one row per item, child bands from list fields) and raises its layout, row, selection, activation and error events; drawn plainly as text lines of its rows, a click activates and selects (cells, or columns by their headers), edits a cell (written back to the list), expands a row by its indicator, sorts by a header and filters by a header drop-down or the filter row.
+// Stand-in for the vendor control library (not its code): a data grid: binds to a list (columns from its fields, one row per item, child bands from list fields) and raises its layout, row, selection, activation and error events; drawn plainly as text lines of its rows (a card view band's rows as cards: UltraGrid.CardView.cs), a click activates and selects (cells, or columns by their headers), edits a cell (written back to the list), expands a row by its indicator, sorts by a header and filters by a header drop-down or the filter row.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -9,7 +9,7 @@ using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinGrid
 {
-	public class UltraGrid : UltraGridBase, ISupportInitialize
+	public partial class UltraGrid : UltraGridBase, ISupportInitialize
 	{
 		private readonly UltraGridLayout displayLayout = new UltraGridLayout();
 		private readonly RowsCollection rows;
@@ -22,6 +22,7 @@ namespace Infragistics.Win.UltraWinGrid
 			this.rows = new RowsCollection(this);
 			this.displayLayout.Grid = this;
 			this.selected = new Selected(this);
+			this.HookGroupByMouse();
 		}
 
 		public event ErrorEventHandler Error;
@@ -231,6 +232,14 @@ namespace Infragistics.Win.UltraWinGrid
 					this.AfterExitEditMode(this, EventArgs.Empty);
 				return true;
 			}
+			// Expands the active row, or collapses it when expanded.
+			if (action == UltraGridAction.ToggleRowExpansion)
+			{
+				if (this.activeRow == null)
+					return false;
+				this.activeRow.Expanded = !this.activeRow.Expanded;
+				return true;
+			}
 			UltraGridCell target = null;
 			UltraGridCell cell = this.activeCell;
 			if (action == UltraGridAction.FirstCellInGrid && this.rows.Count > 0)
@@ -300,7 +309,13 @@ namespace Infragistics.Win.UltraWinGrid
 		public IUIElementDrawFilter DrawFilter { get; set; }
 		/// <summary>Asked before and after the grid's header elements get their children (a caption text element).</summary>
 		public IUIElementCreationFilter CreationFilter { get; set; }
-		public AlphaBlendMode AlphaBlendMode { get; set; }
+		/// <summary>Setting it repaints the grid (its layout's background picture is set with it).</summary>
+		public AlphaBlendMode AlphaBlendMode
+		{
+			get { return this.alphaBlendMode; }
+			set { this.alphaBlendMode = value; this.Invalidate(); }
+		}
+		private AlphaBlendMode alphaBlendMode;
 
 		public RowScrollRegion ActiveRowScrollRegion { get { return this.activeRowScrollRegion ?? (this.activeRowScrollRegion = new RowScrollRegion { Layout = this.DisplayLayout }); } }
 		private RowScrollRegion activeRowScrollRegion;
@@ -325,6 +340,8 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 				// Leaving a row writes its changes (UltraGridRow.Update); a child row made active shows under its expanded parents.
 				UltraGridRow previous = this.ActiveRow;
+				if (previous != null && IsFilterRow(previous))
+					this.ApplyPendingFilters(previous);
 				if (previous != null && previous.HasPendingUpdate)
 				{
 					previous.HasPendingUpdate = false;
@@ -355,7 +372,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private void OnCurrencyManagerPositionChanged(object sender, EventArgs e)
 		{
 			int position = this.currencyManager.Position;
-			if (position >= 0 && position < this.rows.Count)
+			if (position >= 0 && position < this.rows.Count && !this.rows.IsGroupByRows)
 				this.ActiveRow = this.rows[position];
 		}
 
@@ -419,7 +436,7 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			foreach (UltraGridRow row in rows)
 			{
-				if (this.InitializeRow != null)
+				if (this.InitializeRow != null && !row.IsGroupByRow)
 					this.InitializeRow(this, new InitializeRowEventArgs(row, false));
 				foreach (RowsCollection childRows in row.ChildRowsCollections)
 					this.InitializeRows(childRows);
@@ -611,6 +628,7 @@ namespace Infragistics.Win.UltraWinGrid
 
 		internal void OnAfterCardCompressedStateChanged(UltraGridRow row)
 		{
+			this.Invalidate();
 			if (this.AfterCardCompressedStateChanged != null)
 				this.AfterCardCompressedStateChanged(this, new AfterCardCompressedStateChangedEventArgs { Row = row });
 		}
@@ -909,7 +927,7 @@ namespace Infragistics.Win.UltraWinGrid
 		internal const int BandIndent = 16;
 		private int scrollOffset;
 
-		/// <summary>A text line, or the layout's DefaultRowHeight where it is set higher; where rows size to their content (RowSizing Auto...), as high as the tallest control that draws a cell.</summary>
+		/// <summary>A text line, or the layout's DefaultRowHeight where it is set higher; where rows size to their content (RowSizing Auto...), as high as the tallest control that draws a cell (a grid drawing a cell: as high as its rows).</summary>
 		internal int LineHeight
 		{
 			get
@@ -921,17 +939,27 @@ namespace Infragistics.Win.UltraWinGrid
 						foreach (UltraGridColumn column in band.Columns)
 						{
 							Infragistics.Win.UltraWinEditors.UltraControlContainerEditor container = column.EditorComponent as Infragistics.Win.UltraWinEditors.UltraControlContainerEditor;
-							if (container != null && container.RenderingControl != null && !column.Hidden)
-								height = Math.Max(height, container.RenderingControl.Height);
+							if (container == null || container.RenderingControl == null || column.Hidden)
+								continue;
+							// A top band's rows are as high as the rendering control needs for the first row's value.
+							UltraGridRow sample = band.ParentBand == null && this.rows.Count > 0 ? this.rows[0] : null;
+							height = Math.Max(height, sample != null ? container.GetRenderingHeight(sample.Cells[column].Value, sample.Cells[column].Text) : container.RenderingControl.Height);
 						}
 				return height;
 			}
+		}
+
+		/// <summary>The height of all the grid's lines (what a grid that draws a cell needs to show its rows).</summary>
+		internal int ContentHeight
+		{
+			get { return this.GetLines().Count * this.LineHeight + 2; }
 		}
 
 		/// <summary>The lines shown, top to bottom: a RowsCollection stands for the caption line of its band, an UltraGridRow for a row, a List&lt;SummaryValue&gt; for a summary line.</summary>
 		private List<object> GetLines()
 		{
 			List<object> lines = new List<object>();
+			this.AddGroupByBoxLines(lines);
 			AddLines(this.rows, lines);
 			this.scrollOffset = Math.Max(0, Math.Min(this.scrollOffset, lines.Count * this.LineHeight - this.ClientSize.Height));
 			return lines;
@@ -939,16 +967,21 @@ namespace Infragistics.Win.UltraWinGrid
 
 		private void AddLines(RowsCollection rows, List<object> lines)
 		{
+			if (this.AddGroupByLines(rows, lines))
+				return;
 			// The template add row shows above or below the rows where the settings ask for one; the filter row under the captions.
 			AllowAddNew addNew = this.GetAllowAddNew(rows.Band);
 			bool addRow = rows.List != null && addNew != AllowAddNew.No && addNew != AllowAddNew.Yes;
 			bool addRowOnTop = addNew == AllowAddNew.FixedAddRowOnTop || addNew == AllowAddNew.TemplateOnTop || addNew == AllowAddNew.TemplateOnTopWithTabRepeat;
-			if ((rows.Count == 0 && !addRow) || rows.Band.HiddenResolved)
+			if ((rows.Count == 0 && !addRow) || rows.Band.HiddenResolved || this.AddCardAreaLines(rows, lines))
 				return;
 			if (rows.Band.ColHeadersVisible)
 				lines.Add(rows);
 			if (this.ShowsFilterRow(rows.Band))
+			{
+				this.AddFilterOperatorLine(rows, lines);
 				lines.Add(rows.FilterRow);
+			}
 			if (addRow && addRowOnTop)
 				lines.Add(rows.TemplateAddRow);
 			// A summary line (a List<SummaryValue>) lists the summaries shown on it.
@@ -958,6 +991,7 @@ namespace Infragistics.Win.UltraWinGrid
 				if (row.HiddenResolved)
 					continue;
 				lines.Add(row);
+				AddAutoPreviewLine(row, lines);
 				if (row.Expanded)
 					foreach (RowsCollection childRows in row.ChildRowsCollections)
 						AddLines(childRows, lines);
@@ -971,7 +1005,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private List<KeyValuePair<UltraGridColumn, Rectangle>> GetCellBounds(UltraGridBand band, int y)
 		{
 			List<UltraGridColumn> columns = band.Columns.Where(c => !c.Hidden).OrderBy(c => c.Header.VisiblePosition).ToList();
-			int indent = this.RowIndent(band);
+			int indent = this.RowIndent(band) + this.RowSelectorWidth(band);
 			int buttonWidth = 2 * this.LineHeight;
 			int buttonColumns = columns.Count(c => c.Style == ColumnStyle.Button);
 			// A text column whose width was set keeps it; the others share what is left.
@@ -979,18 +1013,24 @@ namespace Infragistics.Win.UltraWinGrid
 			int textColumns = columns.Count(c => c.Style != ColumnStyle.Button && !c.WidthSet);
 			int room = Math.Max(0, this.ClientSize.Width - indent - buttonColumns * buttonWidth);
 			int width = textColumns == 0 ? 0 : Math.Max(0, room - setWidths) / textColumns;
-			// With no horizontal scrolling here, a set width that overruns the grid is narrowed to the room left.
+			// A set width that overruns the grid is narrowed to the room left.
 			int setUsed = 0;
 			List<KeyValuePair<UltraGridColumn, Rectangle>> bounds = new List<KeyValuePair<UltraGridColumn, Rectangle>>();
-			int x = indent;
+			// Unless the columns are auto-fitted, a shared width is at least the caption's; wider lines scroll sideways (hScrollBar).
+			bool autoFit = this.displayLayout.AutoFitStyle == AutoFitStyle.ResizeAllColumns;
+			int x = indent - this.hScrollOffset;
 			foreach (UltraGridColumn column in columns)
 			{
 				int columnWidth = column.Style == ColumnStyle.Button ? buttonWidth : column.WidthSet ? Math.Min(column.Width, Math.Max(0, room - setUsed)) : width;
+				if (!autoFit && column.Style != ColumnStyle.Button && !column.WidthSet)
+					columnWidth = Math.Max(columnWidth, TextRenderer.MeasureText(column.Header.Caption ?? column.Key ?? string.Empty, this.Font).Width + 16);
 				if (column.Style != ColumnStyle.Button && column.WidthSet)
 					setUsed += columnWidth;
-				bounds.Add(new KeyValuePair<UltraGridColumn, Rectangle>(column, new Rectangle(x, y, columnWidth, this.LineHeight)));
+				int left = Math.Max(x, indent);
+				bounds.Add(new KeyValuePair<UltraGridColumn, Rectangle>(column, new Rectangle(left, y, Math.Max(0, x + columnWidth - left), this.LineHeight)));
 				x += columnWidth;
 			}
+			this.linesWidth = Math.Max(this.linesWidth, x + this.hScrollOffset);
 			return bounds;
 		}
 
@@ -1009,7 +1049,7 @@ namespace Infragistics.Win.UltraWinGrid
 			{
 				int y = i * this.LineHeight - this.scrollOffset;
 				UltraGridRow row = lines[i] as UltraGridRow;
-				if (row == null || y + this.LineHeight < 0 || y > this.ClientSize.Height)
+				if (row == null || row.IsGroupByRow || y + this.LineHeight < 0 || y > this.ClientSize.Height)
 					continue;
 				shown.Add(new KeyValuePair<UltraGridRow, List<KeyValuePair<UltraGridColumn, Rectangle>>>(row, this.GetCellBounds(row.Band, y)));
 			}
@@ -1019,10 +1059,11 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The bounds of the shown row (its line across the grid), or null when it is not shown.</summary>
 		internal Rectangle? GetRowRect(UltraGridRow row)
 		{
-			int index = this.GetLines().IndexOf(row);
+			List<object> lines = this.GetLines();
+			int index = lines.IndexOf(row);
 			if (index < 0)
-				return null;
-			int indent = this.RowIndent(row.Band);
+				return this.GetCardRect(row, lines);
+			int indent = row is UltraGridGroupByRow ? this.GroupByRowLeft((UltraGridGroupByRow)row) : this.RowIndent(row.Band);
 			return new Rectangle(indent, index * this.LineHeight - this.scrollOffset, this.ClientSize.Width - indent, this.LineHeight);
 		}
 
@@ -1032,7 +1073,7 @@ namespace Infragistics.Win.UltraWinGrid
 			List<object> lines = this.GetLines();
 			int index = lines.IndexOf(cell.Row);
 			if (index < 0)
-				return null;
+				return this.GetCardCellRect(cell, lines);
 			foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(cell.Row.Band, index * this.LineHeight - this.scrollOffset))
 				if (bounds.Key == cell.Column)
 					return bounds.Value;
@@ -1045,8 +1086,8 @@ namespace Infragistics.Win.UltraWinGrid
 			List<object> lines = this.GetLines();
 			int index = point.Y + this.scrollOffset < 0 ? -1 : (point.Y + this.scrollOffset) / this.LineHeight;
 			UltraGridRow row = index >= 0 && index < lines.Count ? lines[index] as UltraGridRow : null;
-			if (row == null)
-				return null;
+			if (row == null || row.IsGroupByRow)
+				return this.GetCardCellAt(point);
 			foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(row.Band, index * this.LineHeight - this.scrollOffset))
 			{
 				UltraGridCell cell = row.Cells[bounds.Key];
@@ -1080,14 +1121,73 @@ namespace Infragistics.Win.UltraWinGrid
 			element.DirtyChildElements(false);
 		}
 
+		/// <summary>How far the cells are scrolled sideways, the widest line's right edge when last laid out, and the bar that scrolls them.</summary>
+		private int hScrollOffset;
+		internal int HorizontalScrollOffset { get { return this.hScrollOffset; } }
+		private int linesWidth;
+		private HScrollBar hScrollBar;
+
+		/// <summary>Shows the horizontal scrollbar while the widest line is wider than the grid, and hides it (scrolled back) when not.</summary>
+		private void UpdateHorizontalScrollBar()
+		{
+			bool needed = this.linesWidth > this.ClientSize.Width + 1;
+			if (needed && this.hScrollBar == null)
+			{
+				this.hScrollBar = new HScrollBar { Dock = DockStyle.Bottom, SmallChange = 20 };
+				this.hScrollBar.ValueChanged += (sender, args) => { this.hScrollOffset = this.hScrollBar.Value; this.Invalidate(); };
+				this.Controls.Add(this.hScrollBar);
+			}
+			if (this.hScrollBar == null)
+				return;
+			if (needed)
+			{
+				this.hScrollBar.LargeChange = Math.Max(1, this.ClientSize.Width);
+				this.hScrollBar.Maximum = this.linesWidth;
+			}
+			else if (this.hScrollBar.Value != 0)
+				this.hScrollBar.Value = 0;
+			this.hScrollBar.Visible = needed;
+		}
+
+		/// <summary>Scrolls the cells sideways so that the column shows: at the left edge when leftAlign, else by the least distance.</summary>
+		internal void ScrollColumnIntoView(UltraGridColumn column, bool leftAlign)
+		{
+			int saved = this.hScrollOffset;
+			this.hScrollOffset = 0;
+			List<KeyValuePair<UltraGridColumn, Rectangle>> all = this.GetCellBounds(column.Band, 0);
+			this.hScrollOffset = saved;
+			int index = all.FindIndex(k => k.Key == column);
+			if (index < 0)
+				return;
+			int indent = this.RowIndent(column.Band) + this.RowSelectorWidth(column.Band);
+			Rectangle bounds = all[index].Value;
+			int room = this.ClientSize.Width - indent;
+			int target = leftAlign || bounds.X - indent < saved ? bounds.X - indent : bounds.Right - indent > saved + room ? bounds.Right - indent - room : saved;
+			this.hScrollOffset = Math.Max(0, Math.Min(target, all[all.Count - 1].Value.Right - this.ClientSize.Width));
+			if (this.hScrollBar != null)
+				this.hScrollBar.Value = Math.Max(this.hScrollBar.Minimum, Math.Min(this.hScrollOffset, this.hScrollBar.Maximum));
+			this.Invalidate();
+		}
+
 		protected override void OnPaint(PaintEventArgs e)
 		{
 			this.SyncUIElement();
+			this.linesWidth = 0;
 			base.OnPaint(e);
+			this.DrawImageBackground(e.Graphics);
 			List<object> lines = this.GetLines();
 			TextFormatFlags flags = TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix;
 			for (int i = 0; i < lines.Count; i++)
 			{
+				if (lines[i] is UltraGridCardArea)
+				{
+					this.DrawCardArea(e.Graphics, lines, i);
+					continue;
+				}
+				if (this.DrawGroupByLine(e.Graphics, lines, i))
+					continue;
+				if (this.DrawFilterOperatorLine(e.Graphics, lines, i, flags))
+					continue;
 				int y = i * this.LineHeight - this.scrollOffset;
 				if (y + this.LineHeight < 0 || y > this.ClientSize.Height)
 					continue;
@@ -1097,6 +1197,8 @@ namespace Infragistics.Win.UltraWinGrid
 					SummaryValuesCollection.DrawLine(e.Graphics, summaryLine, this.GetCellBounds(summaryLine[0].ParentRows.Band, y), this.Font, flags);
 					continue;
 				}
+				if (this.DrawAutoPreviewLine(e.Graphics, lines[i], y, flags))
+					continue;
 				RowsCollection captionRows = lines[i] as RowsCollection;
 				UltraGridRow row = lines[i] as UltraGridRow;
 				UltraGridBand band = captionRows != null ? captionRows.Band : row.Band;
@@ -1112,11 +1214,10 @@ namespace Infragistics.Win.UltraWinGrid
 					using (Brush tint = new SolidBrush(filterRow ? (filterBack.IsEmpty ? SystemColors.Info : filterBack) : SystemColors.ControlLight))
 						e.Graphics.FillRectangle(tint, this.RowIndent(band), y, this.ClientSize.Width, this.LineHeight);
 				// An empty filter row shows the layout's prompt.
-				if (filterRow && !string.IsNullOrEmpty(this.displayLayout.Override.FilterRowPrompt) && band.Columns.Cast<UltraGridColumn>().All(c => band.ColumnFilters[c].FilterConditions.Count == 0) && this.editControl == null)
-				{
-					TextRenderer.DrawText(e.Graphics, this.displayLayout.Override.FilterRowPrompt, this.Font, new Rectangle(this.RowIndent(band) + 3, y, this.ClientSize.Width, this.LineHeight), SystemColors.GrayText, flags);
+				if (filterRow && this.DrawFilterRowPrompt(e.Graphics, row, y, flags))
 					continue;
-				}
+				if (row != null && !filterRow)
+					this.DrawRowSelector(e.Graphics, row, this.RowIndent(band), y);
 				if (row != null && this.ShowsExpansionIndicator(row))
 				{
 					Rectangle box = this.ExpansionIndicatorRect(row, y);
@@ -1133,13 +1234,16 @@ namespace Infragistics.Win.UltraWinGrid
 					if (captionRows != null)
 					{
 						bool headerSelected = this.selected.Columns.Contains(bounds.Key.Header);
-						e.Graphics.FillRectangle(headerSelected ? SystemBrushes.Highlight : SystemBrushes.Control, cellBounds);
+						// A header's own appearance sets its back colour.
+						Color headerBack = headerSelected ? SystemColors.Highlight : bounds.Key.Header.Appearance.BackColor.IsEmpty ? SystemColors.Control : bounds.Key.Header.Appearance.BackColor;
+						using (Brush back = new SolidBrush(headerBack))
+							e.Graphics.FillRectangle(back, cellBounds);
 						e.Graphics.DrawRectangle(SystemPens.ControlDark, cellBounds.X, cellBounds.Y, cellBounds.Width - 1, cellBounds.Height - 1);
 						// A header shows its filter button (filter drop-down) and its sort indicator at its right end, left of the summary button.
 						Rectangle? filterButton = this.FilterButtonRect(bounds.Key, cellBounds);
 						int right = filterButton.HasValue ? filterButton.Value.Left - 2 : cellBounds.Right - (this.AllowsRowSummaries(band) ? this.LineHeight : 2);
 						if (filterButton.HasValue)
-							ControlPaint.DrawComboButton(e.Graphics, filterButton.Value, band.ColumnFilters[bounds.Key].FilterConditions.Count > 0 ? ButtonState.Pushed : ButtonState.Normal);
+							ControlPaint.DrawComboButton(e.Graphics, filterButton.Value, this.ColumnFiltersOf(captionRows)[bounds.Key].FilterConditions.Count > 0 ? ButtonState.Pushed : ButtonState.Normal);
 						if (bounds.Key.SortIndicator == SortIndicator.Ascending || bounds.Key.SortIndicator == SortIndicator.Descending)
 						{
 							int middle = cellBounds.Y + cellBounds.Height / 2;
@@ -1158,7 +1262,16 @@ namespace Infragistics.Win.UltraWinGrid
 					UltraGridCell cell = row.Cells[bounds.Key];
 					if (cell.Hidden)
 						continue;
+					if (filterRow)
+					{
+						this.DrawFilterCell(e.Graphics, row, bounds.Key, cellBounds, flags);
+						continue;
+					}
 					bool highlighted = rowActive || this.selected.Cells.Contains(cell);
+					Color cellBack = highlighted ? Color.Empty : this.CellBackColor(cell);
+					if (!cellBack.IsEmpty)
+						using (Brush back = new SolidBrush(cellBack))
+							e.Graphics.FillRectangle(back, cellBounds);
 					if (highlighted)
 						using (Brush back = new SolidBrush(rowActive ? highlightBack : SystemColors.Highlight))
 							e.Graphics.FillRectangle(back, cellBounds);
@@ -1203,17 +1316,22 @@ namespace Infragistics.Win.UltraWinGrid
 						TextRenderer.DrawText(e.Graphics, ((int)Math.Round(fraction * 100)) + "%", this.Font, bar, SystemColors.ControlText, flags | TextFormatFlags.HorizontalCenter);
 						continue;
 					}
-					// The text in the fore colour of the cell's, else the column's cell appearance (grey on the add row and rows a filter leaves out).
+					// The text in the fore colour of the cell's, else the column's cell appearance, else the row's (grey on the add row and rows a filter leaves out).
 					Color fore = cell.HasAppearance && !cell.Appearance.ForeColor.IsEmpty ? cell.Appearance.ForeColor
-						: bounds.Key.HasCellAppearance && !bounds.Key.CellAppearance.ForeColor.IsEmpty ? bounds.Key.CellAppearance.ForeColor : this.ForeColor;
-					if ((row.ListObject == null && !filterRow) || row.IsFilteredOut)
+						: bounds.Key.HasCellAppearance && !bounds.Key.CellAppearance.ForeColor.IsEmpty ? bounds.Key.CellAppearance.ForeColor : this.RowColor(row, false);
+					if (fore.IsEmpty)
+						fore = this.ForeColor;
+					if (row.ListObject == null && !filterRow)
 						fore = SystemColors.GrayText;
-					TextRenderer.DrawText(e.Graphics, filterRow ? this.GetFilterOperandText(bounds.Key) : cell.Text, this.Font, textBounds, highlighted ? (rowActive ? highlightFore : SystemColors.HighlightText) : fore, flags);
+					else if (!highlighted)
+						fore = this.PaintFilteredCell(e.Graphics, row, bounds.Key, cellBounds, fore);
+					TextRenderer.DrawText(e.Graphics, cell.Text, this.Font, textBounds, highlighted ? (rowActive ? highlightFore : SystemColors.HighlightText) : fore, flags);
 				}
 				if (row != null)
 					e.Graphics.DrawLine(SystemPens.ControlLight, this.RowIndent(band), y + this.LineHeight - 1, this.ClientSize.Width, y + this.LineHeight - 1);
 			}
 			this.DrawDataAreaFilter(e.Graphics);
+			this.UpdateHorizontalScrollBar();
 		}
 
 		/// <summary>A draw filter that asks for the data area's element (rows and columns region) draws after it.</summary>
@@ -1252,7 +1370,28 @@ namespace Infragistics.Win.UltraWinGrid
 				base.OnMouseDown(e);
 				return;
 			}
+			if (e.Button == MouseButtons.Left && this.OnCardAreaMouseDown(e.Location))
+			{
+				base.OnMouseDown(e);
+				return;
+			}
+			if (e.Button == MouseButtons.Left && this.OnGroupByMouseDown(e.Location))
+			{
+				base.OnMouseDown(e);
+				return;
+			}
+			if (e.Button == MouseButtons.Left && this.OnFilterOperatorLineMouseDown(e.Location))
+			{
+				base.OnMouseDown(e);
+				return;
+			}
 			UltraGridCell cell = e.Button == MouseButtons.Left ? this.GetCellFromPoint(e.Location) : null;
+			if (cell != null && IsFilterRow(cell.Row) && this.OnFilterCellMouseDown(cell, e.Location))
+			{
+				this.Invalidate();
+				base.OnMouseDown(e);
+				return;
+			}
 			if (cell != null)
 			{
 				this.ActiveRow = cell.Row;
@@ -1284,7 +1423,7 @@ namespace Infragistics.Win.UltraWinGrid
 				// Where a click edits (the default), the cell goes into edit mode; a filter row cell always does.
 				CellClickAction clickAction = this.GetCellClickAction(cell.Column);
 				if ((IsFilterRow(cell.Row) || clickAction == CellClickAction.Default || clickAction == CellClickAction.Edit || clickAction == CellClickAction.EditAndSelectText)
-					&& this.BeginCellEdit(cell, null) && this.editControl is ComboBox)
+					&& this.BeginCellEdit(cell, null) && this.editControl is ComboBox && this.editAutoSuggest == null)
 					((ComboBox)this.editControl).DroppedDown = true;
 				this.Invalidate();
 			}
@@ -1297,6 +1436,8 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			this.EndCellEdit(true);
 			base.OnMouseWheel(e);
+			if (this.ScrollCardAreaAt(e.Location, -Math.Sign(e.Delta)))
+				return;
 			this.scrollOffset -= Math.Sign(e.Delta) * 3 * this.LineHeight;
 			this.GetLines();
 			this.Invalidate();
@@ -1371,7 +1512,7 @@ namespace Infragistics.Win.UltraWinGrid
 			return action == HeaderClickAction.ExternalSortSingle || action == HeaderClickAction.ExternalSortMulti;
 		}
 
-		/// <summary>Whether rows a filter leaves out are hidden (else they are shown greyed).</summary>
+		/// <summary>Whether rows a filter leaves out are hidden (else they are shown in the filter appearances, greyed where disabled).</summary>
 		internal bool HidesFilteredOutRows(UltraGridBand band)
 		{
 			RowFilterAction action = this.BandOverride(band).RowFilterAction != RowFilterAction.Default ? this.BandOverride(band).RowFilterAction : this.displayLayout.Override.RowFilterAction;
@@ -1428,7 +1569,7 @@ namespace Infragistics.Win.UltraWinGrid
 
 		private static bool IsTemplateRow(UltraGridRow row)
 		{
-			return row.ListObject == null && row.ParentCollection != null && !IsFilterRow(row);
+			return row.ListObject == null && row.ParentCollection != null && !IsFilterRow(row) && !row.IsGroupByRow;
 		}
 
 		/// <summary>Rows of a band with child bands show an expansion indicator (unless the settings say never; only rows with child rows by default).</summary>
@@ -1444,7 +1585,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private int RowIndent(UltraGridBand band)
 		{
 			bool hasChildBands = this.displayLayout.Bands.Cast<UltraGridBand>().Any(b => b.ParentBand != null && !b.HiddenResolved);
-			return (band.Depth + (hasChildBands ? 1 : 0)) * BandIndent;
+			return (band.Depth + (hasChildBands ? 1 : 0)) * BandIndent + this.GroupByIndent(band);
 		}
 
 		private Rectangle ExpansionIndicatorRect(UltraGridRow row, int y)
@@ -1467,7 +1608,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (cell == null || cell.IsInEditMode || cell.Column.Style == ColumnStyle.Button)
 				return false;
 			bool filterCell = IsFilterRow(cell.Row);
-			if (filterCell ? !this.AllowsFiltering(cell.Column) : !cell.CanEnterEditMode)
+			if (filterCell ? !this.AllowsFiltering(cell.Column) || this.GetFilterOperandStyle(cell.Column) == FilterOperandStyle.None : !cell.CanEnterEditMode || this.IsDisabledByFilter(cell.Row))
 				return false;
 			this.EndCellEdit(true);
 			if (this.activeCell != cell)
@@ -1489,7 +1630,9 @@ namespace Infragistics.Win.UltraWinGrid
 				this.CommitCellValue(cell, check);
 				return true;
 			}
-			IList items = filterCell ? null : GetListItems(cell.Column);
+			if (!filterCell && this.EditCheckedItems(cell, bounds.Value))
+				return true;
+			IList items = filterCell ? this.GetFilterOperandItems(cell) : GetListItems(cell.Column);
 			Control control;
 			if (items != null)
 			{
@@ -1508,28 +1651,39 @@ namespace Infragistics.Win.UltraWinGrid
 						dropDown.SelectRow(combo.SelectedIndex);
 					this.SetEditorValue(cell, item == null ? null : item.DataValue);
 					this.RaiseCellChange(cell);
+					if (filterCell)
+						this.OnFilterCellTextChanged(cell, item == null ? string.Empty : Convert.ToString(item.DataValue));
 				};
+				if (cell.Column.ValueList is UltraDropDown)
+					((UltraDropDown)cell.Column.ValueList).WatchList(combo);
 				combo.DropDownClosed += (s, e) =>
 				{
 					if (this.AfterCellListCloseUp != null)
 						this.AfterCellListCloseUp(this, new CellEventArgs(cell));
 				};
+				this.AttachAutoComplete(combo, cell, items);
 				control = combo;
 			}
 			else
 			{
 				object value = cell.Value;
-				string text = filterCell ? this.GetFilterOperandText(cell.Column) : value == null || value is DBNull ? string.Empty : value.ToString();
+				string text = filterCell ? this.GetFilterOperandText(cell.Row, cell.Column) : value == null || value is DBNull ? string.Empty : value.ToString();
 				TextBox box = new TextBox { BorderStyle = BorderStyle.FixedSingle, Text = typed ?? text };
+				if (filterCell)
+					box.KeyDown += this.OnFilterEditKeyDown;
+				if (filterCell && typed != null)
+					this.OnFilterCellTextChanged(cell, typed);
 				box.TextChanged += (s, e) =>
 				{
+					if (filterCell)
+						this.OnFilterCellTextChanged(cell, box.Text);
 					this.SetEditorValue(cell, box.Text);
 					this.RaiseCellChange(cell);
 				};
 				box.PreviewKeyDown += (s, e) => { if (e.KeyCode == Keys.Tab) e.IsInputKey = true; };
 				control = box;
 			}
-			control.Bounds = bounds.Value;
+			control.Bounds = filterCell ? this.FilterOperandRect(cell.Row, cell.Column, bounds.Value) : bounds.Value;
 			control.Font = this.Font;
 			// A list is as wide as its longest line (a drop-down grid's row shows all its columns).
 			ComboBox list = control as ComboBox;
@@ -1537,12 +1691,13 @@ namespace Infragistics.Win.UltraWinGrid
 				foreach (ValueListItem item in items)
 					list.DropDownWidth = Math.Max(list.DropDownWidth, TextRenderer.MeasureText(item.DisplayText ?? string.Empty, this.Font).Width + SystemInformation.VerticalScrollBarWidth + 4);
 			control.KeyDown += this.OnEditControlKeyDown;
-			control.Leave += (s, e) => this.EndCellEdit(true);
+			control.Leave += (s, e) => { if (!this.PickingSuggestion) this.EndCellEdit(true); };
 			this.editCell = cell;
 			this.editControl = control;
 			cell.EnterEditMode(true);
 			this.Controls.Add(control);
 			control.Focus();
+			this.TypeIntoAutoComplete(typed);
 			TextBox textBox = control as TextBox;
 			if (textBox != null)
 			{
@@ -1569,6 +1724,101 @@ namespace Infragistics.Win.UltraWinGrid
 			if (bindable != null && bindable.ValueListItems.Count > 0)
 				return bindable.ValueListItems;
 			return column.EditorComponentItems;
+		}
+
+		/// <summary>The auto-complete of the list cell being edited (null when its column's AutoCompleteMode completes nothing).</summary>
+		private AutoSuggestList editAutoSuggest;
+
+		/// <summary>Where the column's AutoCompleteMode completes, its list cell takes typing: the combo editor's auto-complete appends and suggests from the list's items as the column's AutoCompleteMode and AutoSuggestFilterMode say (the column's value list formats the suggestions). Where the column leaves them Default, a combo editor given as its editor control has the say. A drop-down list column (or editor) takes no typed text.</summary>
+		private void AttachAutoComplete(ComboBox combo, UltraGridCell cell, IList items)
+		{
+			UltraGridColumn column = cell.Column;
+			Infragistics.Win.UltraWinEditors.UltraComboEditor editor = (column.EditorComponent ?? column.EditorControl) as Infragistics.Win.UltraWinEditors.UltraComboEditor;
+			Func<AutoCompleteMode> mode = () => column.AutoCompleteMode != AutoCompleteMode.Default || editor == null ? column.AutoCompleteMode : editor.AutoCompleteMode;
+			Func<AutoSuggestFilterMode> filter = () => column.AutoSuggestFilterMode != AutoSuggestFilterMode.Default || editor == null ? column.AutoSuggestFilterMode : editor.AutoSuggestFilterMode;
+			// A value list (also a drop-down grid, whose list lines show all its columns) completes to its items' display texts.
+			IValueList valueList = column.ValueList;
+			Func<IList<string>> texts = () => valueList != null ? Enumerable.Range(0, valueList.ItemCount).Select(i => valueList.GetText(i) ?? string.Empty).ToList() : items.Cast<ValueListItem>().Select(i => i.DisplayText ?? string.Empty).ToList();
+			AutoSuggestList suggest = new AutoSuggestList(combo, texts, mode, filter, () => column.ValueList as ValueList, (text, typed) =>
+			{
+				combo.Text = text;
+				combo.SelectionStart = typed;
+				combo.SelectionLength = text.Length - typed;
+				this.SetEditorValue(cell, text);
+				this.RaiseCellChange(cell);
+			});
+			if (!suggest.Active || column.Style == ColumnStyle.DropDownList || (editor != null && editor.DropDownStyle == DropDownStyle.DropDownList))
+				return;
+			combo.DropDownStyle = ComboBoxStyle.DropDown;
+			combo.KeyPress += (s, e) =>
+			{
+				if (!e.Handled && suggest.KeyPress(e.KeyChar, combo.Text, combo.SelectionStart, combo.SelectionLength))
+					e.Handled = true;
+			};
+			this.editAutoSuggest = suggest;
+		}
+
+		/// <summary>A column whose combo editor shows check boxes with the checked items as its value: the cell's list has a check box for each item (checked where the cell's text names it) and stays open for the next check; closing it after a check writes the checked items' texts, joined by the list separator, to the cell.</summary>
+		private bool EditCheckedItems(UltraGridCell cell, Rectangle bounds)
+		{
+			Infragistics.Win.UltraWinEditors.UltraComboEditor editor = (cell.Column.EditorComponent ?? cell.Column.EditorControl) as Infragistics.Win.UltraWinEditors.UltraComboEditor;
+			if (editor == null || editor.Items.Count == 0 || editor.CheckedListSettings.CheckBoxStyle != CheckStyle.CheckBox || editor.CheckedListSettings.EditorValueSource != EditorWithComboValueSource.CheckedItems)
+				return false;
+			string separator = editor.CheckedListSettings.ListSeparatorResolved;
+			string[] current = Convert.ToString(cell.Value).Split(new[] { separator.Trim().Length > 0 ? separator.Trim() : separator }, StringSplitOptions.None).Select(t => t.Trim()).ToArray();
+			ContextMenuStrip menu = new ContextMenuStrip();
+			bool changed = false;
+			bool[] checks = editor.Items.Select(i => current.Contains(i.DisplayText)).ToArray();
+			CheckedListDropDown.AddCheckItems(menu, this, new Point(bounds.Left, bounds.Bottom), editor.Items.Select(i => i.DisplayText).ToList(), i => checks[i] ? CheckState.Checked : CheckState.Unchecked, i =>
+			{
+				checks[i] = !checks[i];
+				changed = true;
+			});
+			menu.Closed += (s, e) =>
+			{
+				if (e.CloseReason == ToolStripDropDownCloseReason.ItemClicked)
+					return;
+				string text = string.Join(separator, menu.Items.OfType<ToolStripMenuItem>().Where(i => i.Checked).Select(i => i.Text));
+				if (changed && text != Convert.ToString(cell.Value))
+				{
+					this.SetEditorValue(cell, text);
+					this.RaiseCellChange(cell);
+					this.CommitCellValue(cell, text);
+				}
+				this.Invalidate();
+			};
+			menu.Show(this, new Point(bounds.Left, bounds.Bottom));
+			return true;
+		}
+
+		/// <summary>The character that started the edit goes through the auto-complete (the cell starts empty).</summary>
+		private void TypeIntoAutoComplete(string typed)
+		{
+			ComboBox combo = this.editControl as ComboBox;
+			if (this.editAutoSuggest == null || combo == null)
+				return;
+			if (typed == null)
+			{
+				combo.SelectAll();
+				return;
+			}
+			combo.Text = string.Empty;
+			foreach (char c in typed)
+				this.editAutoSuggest.KeyPress(c, combo.Text, combo.SelectionStart, combo.SelectionLength);
+		}
+
+		/// <summary>A click on the edited cell's suggestions takes the focus for a moment: the edit goes on (the pick gives the focus back).</summary>
+		private bool PickingSuggestion
+		{
+			get { return this.editAutoSuggest != null && this.editAutoSuggest.HasMouse; }
+		}
+
+		/// <summary>While a list cell's suggestions show, Up, Down, Enter and Escape go to them (before the edit control's own keys).</summary>
+		protected override bool ProcessCmdKey(ref Message msg, Keys keyData)
+		{
+			if (this.editAutoSuggest != null && (keyData == Keys.Up || keyData == Keys.Down || keyData == Keys.Enter || keyData == Keys.Escape) && this.editAutoSuggest.KeyDown(keyData))
+				return true;
+			return base.ProcessCmdKey(ref msg, keyData);
 		}
 
 		/// <summary>The column's editor (one no control hosts) holds the value being edited, as CellChange handlers read it.</summary>
@@ -1625,7 +1875,7 @@ namespace Infragistics.Win.UltraWinGrid
 				ComboBox combo = control as ComboBox;
 				object newValue = null;
 				bool converted = true;
-				if (commit && combo != null)
+				if (commit && combo != null && combo.DropDownStyle == ComboBoxStyle.DropDownList)
 				{
 					converted = combo.SelectedItem != null;
 					newValue = converted ? ((ValueListItem)combo.SelectedItem).DataValue : null;
@@ -1636,6 +1886,9 @@ namespace Infragistics.Win.UltraWinGrid
 					converted = this.TryConvert(cell.Column, control.Text, out newValue);
 				this.editControl = null;
 				this.editCell = null;
+				if (this.editAutoSuggest != null)
+					this.editAutoSuggest.Remove();
+				this.editAutoSuggest = null;
 				cell.ExitEditMode();
 				this.Controls.Remove(control);
 				control.Dispose();
@@ -1694,14 +1947,13 @@ namespace Infragistics.Win.UltraWinGrid
 			UltraGridRow row = cell.Row;
 			if (IsFilterRow(row))
 			{
-				string text = newValue as string;
-				this.ApplyColumnFilter(cell.Column, this.GetFilterRowOperator(cell.Column), string.IsNullOrEmpty(text) ? null : text);
+				this.CommitFilterCell(cell, newValue as string);
 				return;
 			}
 			object oldValue = cell.Value;
 			if (object.Equals(oldValue, newValue) || ((oldValue == null || oldValue is DBNull) && (newValue == null || newValue is DBNull)))
 				return;
-			BeforeCellUpdateEventArgs before = new BeforeCellUpdateEventArgs();
+			BeforeCellUpdateEventArgs before = new BeforeCellUpdateEventArgs { Cell = cell, NewValue = newValue };
 			if (this.BeforeCellUpdate != null)
 				this.BeforeCellUpdate(this, before);
 			if (before.Cancel)
@@ -1784,64 +2036,97 @@ namespace Infragistics.Win.UltraWinGrid
 			return FilterComparisionOperator.Equals;
 		}
 
-		private string GetFilterOperandText(UltraGridColumn column)
-		{
-			ColumnFilter filter = column.Band.ColumnFilters[column];
-			object operand = filter.FilterConditions.Count == 0 ? null : filter.FilterConditions[0].CompareValue;
-			return operand == null ? string.Empty : operand.ToString();
-		}
-
-		/// <summary>Sets the column's filter to one condition (none for a null operand) after BeforeRowFilterChanged, which can cancel, then raises AfterRowFilterChanged; rows the filters leave out are hidden or greyed.</summary>
-		internal void ApplyColumnFilter(UltraGridColumn column, FilterComparisionOperator op, object operand)
+		/// <summary>Sets the column's filter (the band's, or that of the given rows where they are filtered apart) to one condition (none for a null operand; more, or-ed, for orOperands) after BeforeRowFilterChanged, which can cancel, then raises AfterRowFilterChanged; rows the filters leave out are hidden, or shown in the filter appearances (PaintFilteredCell).</summary>
+		internal void ApplyColumnFilter(UltraGridColumn column, FilterComparisionOperator op, object operand, RowsCollection rows = null, IEnumerable<object> orOperands = null)
 		{
 			BeforeRowFilterChangedEventArgs before = new BeforeRowFilterChangedEventArgs();
 			if (this.BeforeRowFilterChanged != null)
 				this.BeforeRowFilterChanged(this, before);
 			if (before.Cancel)
 				return;
-			ColumnFilter filter = column.Band.ColumnFilters[column];
+			ColumnFilter filter = (rows == null ? column.Band.ColumnFilters : this.ColumnFiltersOf(rows))[column];
+			filter.PendingOperandText = null;
 			filter.FilterConditions.Clear();
 			if (operand != null)
 				filter.FilterConditions.Add(new FilterCondition(column, op, operand));
+			// Further operands (values checked in a filter menu) are conditions any one of which passes a row.
+			if (orOperands != null)
+			{
+				filter.LogicalOperator = FilterLogicalOperator.Or;
+				foreach (object more in orOperands)
+					filter.FilterConditions.Add(new FilterCondition(column, op, more));
+			}
 			if (this.ActiveRow != null && this.ActiveRow.HiddenResolved)
 				this.ActiveRow = null;
 			if (this.AfterRowFilterChanged != null)
-				this.AfterRowFilterChanged(this, new AfterRowFilterChangedEventArgs { Column = column, NewColumnFilter = filter, Rows = this.rows });
+				this.AfterRowFilterChanged(this, new AfterRowFilterChangedEventArgs { Column = column, NewColumnFilter = filter, Rows = rows ?? this.rows });
 			this.Invalidate();
 		}
 
-		/// <summary>A header's filter button drops down "(All)" and the column's distinct values in the band's rows; picking one filters on it.</summary>
+		/// <summary>A header's filter button drops down "(All)", "(Blanks)", "(NonBlanks)" and the column's distinct values in the band's rows (in the header's own rows where they are filtered apart), as BeforeRowFilterDropDownPopulate leaves them; picking one filters on it.</summary>
 		private void ShowFilterDropDown(UltraGridColumn column, Rectangle header)
 		{
-			ContextMenuStrip menu = this.filterDropDown = new ContextMenuStrip();
-			menu.Items.Add("(All)", null, (s, e) => this.ApplyColumnFilter(column, FilterComparisionOperator.Equals, null));
-			SortedDictionary<string, object> values = new SortedDictionary<string, object>(StringComparer.CurrentCultureIgnoreCase);
-			foreach (UltraGridRow row in this.RowsOfBand(this.rows, column.Band))
+			int lineY;
+			RowsCollection scope = this.GetLineAt(new Point(header.X + 1, header.Y + 1), out lineY) as RowsCollection;
+			if (this.ShowFilterProviderMenu(column, header, scope))
+				return;
+			bool apart = scope != null && this.ColumnFiltersOf(scope) != column.Band.ColumnFilters;
+			// The list (All), (Blanks), (NonBlanks) and the values in order goes to BeforeRowFilterDropDownPopulate, whose handler can change it.
+			ValueList list = new ValueList();
+			ValueListItem all = list.ValueListItems.Add(null, "(All)");
+			ValueListItem blanks = list.ValueListItems.Add(DBNull.Value, "(Blanks)");
+			ValueListItem nonBlanks = list.ValueListItems.Add(DBNull.Value, "(NonBlanks)");
+			Dictionary<string, object> values = new Dictionary<string, object>(StringComparer.CurrentCultureIgnoreCase);
+			foreach (UltraGridRow row in apart ? scope.Cast<UltraGridRow>() : this.RowsOfBand(this.rows, column.Band))
 			{
 				object value = row.Cells[column].Value;
 				string text = row.Cells[column].Text;
 				if (value != null && !(value is DBNull) && !values.ContainsKey(text))
 					values.Add(text, value);
+				// A menu lists the first thousand distinct values (a band of tens of thousands would take minutes to list).
+				if (values.Count == 1000)
+					break;
 			}
-			foreach (KeyValuePair<string, object> value in values)
+			foreach (KeyValuePair<string, object> value in values.OrderBy(v => v.Value, Comparer<object>.Create(FilterCondition.Compare)))
+				list.ValueListItems.Add(value.Value, value.Key);
+			BeforeRowFilterDropDownPopulateEventArgs populate = new BeforeRowFilterDropDownPopulateEventArgs { Column = column, ValueList = list };
+			if (this.BeforeRowFilterDropDownPopulate != null)
+				this.BeforeRowFilterDropDownPopulate(this, populate);
+			if (populate.Cancel)
+				return;
+			// The items show in a list of at most twenty lines that scrolls; a click on one, or Enter, filters on it.
+			// The list takes the keyboard, so the drop-down is disposed only when the next one opens (Mono's loop still reads it after it closes).
+			if (this.filterDropDown != null)
+				this.filterDropDown.Dispose();
+			ContextMenuStrip menu = this.filterDropDown = new ContextMenuStrip();
+			ListBox box = new ListBox { IntegralHeight = false, DisplayMember = "DisplayText", Font = this.Font };
+			box.Items.AddRange(list.ValueListItems.Cast<object>().ToArray());
+			box.Size = new Size(Math.Max(header.Width, 160), Math.Min(20, Math.Max(1, box.Items.Count)) * box.ItemHeight + 4);
+			EventHandler pick = (s, e) =>
 			{
-				object operand = value.Value;
-				menu.Items.Add(value.Key, null, (s, e) => this.ApplyColumnFilter(column, FilterComparisionOperator.Equals, operand));
-			}
-			menu.Closed += (s, e) => this.BeginInvoke(new MethodInvoker(menu.Dispose));
+				ValueListItem picked = box.SelectedItem as ValueListItem;
+				if (picked == null)
+					return;
+				menu.Close();
+				this.ApplyColumnFilter(column, picked == nonBlanks ? FilterComparisionOperator.NotEquals : FilterComparisionOperator.Equals, picked == all ? null : picked.DataValue, scope);
+			};
+			box.Click += pick;
+			box.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter) pick(s, e); };
+			menu.Items.Add(new ToolStripControlHost(box) { AutoSize = false, Size = box.Size, Margin = Padding.Empty, Padding = Padding.Empty });
+			menu.Opened += (s, e) => box.Focus();
 			menu.Show(this, new Point(header.Left, header.Bottom));
 		}
 
-		/// <summary>The filter drop-down last shown.</summary>
+		/// <summary>The filter drop-down last shown (its one item hosts the list).</summary>
 		private ContextMenuStrip filterDropDown;
 
 		private IEnumerable<UltraGridRow> RowsOfBand(RowsCollection rows, UltraGridBand band)
 		{
 			foreach (UltraGridRow row in rows)
 			{
-				if (row.Band == band)
+				if (row.Band == band && !row.IsGroupByRow)
 					yield return row;
-				else if (band.Depth > row.Band.Depth)
+				else if (band.Depth > row.Band.Depth || row.IsGroupByRow)
 					foreach (RowsCollection childRows in row.ChildRowsCollections)
 						foreach (UltraGridRow child in this.RowsOfBand(childRows, band))
 							yield return child;
@@ -1882,7 +2167,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Makes the shown data row that many rows below (or above) the active row active; the active cell follows in its column.</summary>
 		private void MoveActiveRow(int step)
 		{
-			List<UltraGridRow> shown = this.GetLines().OfType<UltraGridRow>().Where(r => r.ListObject != null || IsTemplateRow(r)).ToList();
+			List<UltraGridRow> shown = this.ShownLineRows(this.GetLines()).Where(r => r.ListObject != null || IsTemplateRow(r)).ToList();
 			if (shown.Count == 0)
 				return;
 			int index = this.ActiveRow == null ? -1 : shown.IndexOf(this.ActiveRow);
@@ -1917,7 +2202,10 @@ namespace Infragistics.Win.UltraWinGrid
 				return;
 			int index = this.GetLines().IndexOf(row);
 			if (index < 0)
+			{
+				this.ScrollCardIntoView(row);
 				return;
+			}
 			if (index * this.LineHeight < this.scrollOffset)
 				this.scrollOffset = index * this.LineHeight;
 			else if ((index + 1) * this.LineHeight > this.scrollOffset + this.ClientSize.Height)
@@ -1964,7 +2252,7 @@ namespace Infragistics.Win.UltraWinGrid
 			base.OnGotFocus(e);
 			if (this.mouseActivating || this.editControl != null || this.ActiveRow != null)
 				return;
-			UltraGridRow first = this.GetLines().OfType<UltraGridRow>().FirstOrDefault(r => r.ListObject != null);
+			UltraGridRow first = this.ShownLineRows(this.GetLines()).FirstOrDefault(r => r.ListObject != null);
 			if (first != null)
 				this.ActiveRow = first;
 		}
@@ -1972,6 +2260,11 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Leaving the grid updates the active row's changes.</summary>
 		protected override void OnLeave(EventArgs e)
 		{
+			if (this.PickingSuggestion)
+			{
+				base.OnLeave(e);
+				return;
+			}
 			this.EndCellEdit(true);
 			base.OnLeave(e);
 			UltraGridRow row = this.ActiveRow;

@@ -80,8 +80,24 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.ParentBand == null ? 0 : this.ParentBand.Depth + 1; }
 		}
 
-		public bool CardView { get; set; }
-		public UltraGridCardSettings CardSettings { get; } = new UltraGridCardSettings();
+		private bool cardView;
+		private UltraGridCardSettings cardSettings;
+
+		/// <summary>Whether the band's rows show as cards (see UltraGrid.CardView.cs); a change redraws the grid.</summary>
+		public bool CardView
+		{
+			get { return this.cardView; }
+			set
+			{
+				this.cardView = value;
+				this.InvalidateGrid();
+			}
+		}
+
+		public UltraGridCardSettings CardSettings
+		{
+			get { return this.cardSettings ?? (this.cardSettings = new UltraGridCardSettings { Band = this }); }
+		}
 
 		/// <summary>Makes each shown column (hidden ones too when asked) as wide as its widest text: its caption (with room for the header's buttons) and its cells' texts in the grid's rows of this band.</summary>
 		public void PerformAutoResizeColumns(bool sizeHiddenColumns, PerformAutoSizeType autoSizeType)
@@ -156,9 +172,28 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		/// <summary>The indent of a group-by row under another (-1: the default).</summary>
-		public int IndentationGroupByRow { get; set; } = -1;
-		/// <summary>The width left for a group-by row's expansion indicator (-1: the default).</summary>
-		public int IndentationGroupByRowExpansionIndicator { get; set; } = -1;
+		public int IndentationGroupByRow
+		{
+			get { return this.indentationGroupByRow; }
+			set { this.indentationGroupByRow = value; this.InvalidateGrid(); }
+		}
+
+		private int indentationGroupByRow = -1;
+
+		/// <summary>The space left of a group-by row's expansion indicator (-1: the default).</summary>
+		public int IndentationGroupByRowExpansionIndicator
+		{
+			get { return this.indentationGroupByRowExpansionIndicator; }
+			set { this.indentationGroupByRowExpansionIndicator = value; this.InvalidateGrid(); }
+		}
+
+		private int indentationGroupByRowExpansionIndicator = -1;
+
+		internal void InvalidateGrid()
+		{
+			if (this.Layout != null && this.Layout.Grid != null)
+				this.Layout.Grid.Invalidate();
+		}
 
 		public UIElementBorderStyle BorderStyleCellResolved
 		{

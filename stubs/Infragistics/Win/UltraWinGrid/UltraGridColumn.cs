@@ -110,8 +110,19 @@ namespace Infragistics.Win.UltraWinGrid
 		public ButtonDisplayStyle ButtonDisplayStyle { get; set; }
 		public SortIndicator SortIndicator { get; set; }
 		public bool IsGroupByColumn { get; set; }
-		/// <summary>How the column's group-by rows group (kept; the stand-in grid does not group).</summary>
-		public GroupByMode GroupByMode { get; set; }
+		/// <summary>How the column's group-by rows group; a change groups the shown rows again.</summary>
+		public GroupByMode GroupByMode
+		{
+			get { return this.groupByMode; }
+			set
+			{
+				this.groupByMode = value;
+				if (this.Band != null && this.Band.Layout != null && this.Band.Layout.Grid != null)
+					this.Band.Layout.Grid.Invalidate();
+			}
+		}
+
+		private GroupByMode groupByMode;
 
 		private System.Type dataType;
 
@@ -270,10 +281,10 @@ namespace Infragistics.Win.UltraWinGrid
 					value = converted;
 			}
 			System.Collections.Generic.List<UltraGridRow> targets = new System.Collections.Generic.List<UltraGridRow>();
-			if (rows != null)
+			if (rows != null && !rows.IsGroupByRows)
 				targets.AddRange(rows);
 			else
-				CollectRows(grid.Rows, this.Band, targets);
+				CollectRows(rows ?? grid.Rows, this.Band, targets);
 			foreach (UltraGridRow row in targets)
 			{
 				if (row.Band != this.Band)
@@ -287,7 +298,7 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			foreach (UltraGridRow row in rows)
 			{
-				if (row.Band == band)
+				if (row.Band == band && !row.IsGroupByRow)
 					found.Add(row);
 				else
 					foreach (RowsCollection childRows in row.ChildRowsCollections)

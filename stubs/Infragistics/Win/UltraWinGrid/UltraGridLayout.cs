@@ -91,7 +91,19 @@ namespace Infragistics.Win.UltraWinGrid
 		public bool UseFixedHeaders { get; set; }
 		public ScrollBounds ScrollBounds { get; set; }
 		public ScrollStyle ScrollStyle { get; set; }
-		public ViewStyleBand ViewStyleBand { get; set; }
+		/// <summary>How the bands show; OutlookGroupBy shows the group-by box and groups the rows by their band's group-by columns (a change shows at once).</summary>
+		public ViewStyleBand ViewStyleBand
+		{
+			get { return this.viewStyleBand; }
+			set
+			{
+				this.viewStyleBand = value;
+				if (this.Grid != null)
+					this.Grid.Invalidate();
+			}
+		}
+
+		private ViewStyleBand viewStyleBand;
 		public ViewStyle ViewStyle { get; set; }
 		public RowConnectorStyle RowConnectorStyle { get; set; }
 		public Infragistics.Win.UltraWinScrollBar.ScrollBarLook ScrollBarLook { get; set; } = new Infragistics.Win.UltraWinScrollBar.ScrollBarLook();
@@ -201,7 +213,7 @@ namespace Infragistics.Win.UltraWinGrid
 			return DrawUtility.CalculateBorderWidths(borderStyle).Left;
 		}
 
-		/// <summary>Writes the layout's settings to the stream as XML: the auto-fit style, the row connector style, the override's cell padding, cell spacing, row sizing and cell click action and, per band, each column's width, hidden state and position.</summary>
+		/// <summary>Writes the layout's settings to the stream as XML: the auto-fit style, the row connector style, the override's cell padding, cell spacing, row sizing and cell click action and, per band, each column's width, hidden state and position and the band's column filters.</summary>
 		public void Save(System.IO.Stream stream)
 		{
 			System.Xml.Linq.XElement root = new System.Xml.Linq.XElement("Layout", new System.Xml.Linq.XAttribute("AutoFitStyle", this.AutoFitStyle),
@@ -216,6 +228,7 @@ namespace Infragistics.Win.UltraWinGrid
 					bandElement.Add(new System.Xml.Linq.XElement("Column", new System.Xml.Linq.XAttribute("Key", column.Key),
 						new System.Xml.Linq.XAttribute("Width", column.Width), new System.Xml.Linq.XAttribute("Hidden", column.Hidden),
 						new System.Xml.Linq.XAttribute("VisiblePosition", column.Header.VisiblePosition)));
+				SaveColumnFilters(band, bandElement);
 				root.Add(bandElement);
 			}
 			new System.Xml.Linq.XDocument(root).Save(stream);
@@ -269,6 +282,7 @@ namespace Infragistics.Win.UltraWinGrid
 						band.CardView = (bool)bandElement.Attribute("CardView");
 						band.CardSettings.Style = (CardStyle)Enum.Parse(typeof(CardStyle), (string)bandElement.Attribute("CardStyle"));
 					}
+					LoadColumnFilters(band, bandElement);
 					foreach (System.Xml.Linq.XElement columnElement in bandElement.Elements("Column"))
 						foreach (UltraGridColumn column in band.Columns)
 							if (column.Key == (string)columnElement.Attribute("Key"))
@@ -282,14 +296,56 @@ namespace Infragistics.Win.UltraWinGrid
 				this.Grid.Invalidate();
 		}
 
+		/// <summary>Writes the band's column filters: how they combine, and each plain condition's column, operator and operand (with its type).</summary>
+		private static void SaveColumnFilters(UltraGridBand band, System.Xml.Linq.XElement bandElement)
+		{
+			System.Xml.Linq.XElement filters = new System.Xml.Linq.XElement("ColumnFilters", new System.Xml.Linq.XAttribute("LogicalOperator", band.ColumnFilters.LogicalOperator));
+			foreach (UltraGridColumn column in band.Columns)
+			{
+				ColumnFilter filter = band.ColumnFilters[column];
+				foreach (FilterCondition condition in filter.FilterConditions)
+					if (condition.GetType() == typeof(FilterCondition) && condition.CompareValue is IConvertible)
+						filters.Add(new System.Xml.Linq.XElement("Condition", new System.Xml.Linq.XAttribute("Column", column.Key), new System.Xml.Linq.XAttribute("LogicalOperator", filter.LogicalOperator),
+							new System.Xml.Linq.XAttribute("Operator", condition.ComparisionOperator), new System.Xml.Linq.XAttribute("Type", condition.CompareValue.GetType().FullName),
+							new System.Xml.Linq.XAttribute("Value", Convert.ToString(condition.CompareValue, System.Globalization.CultureInfo.InvariantCulture))));
+			}
+			bandElement.Add(filters);
+		}
+
+		/// <summary>Replaces the band's column filters with the saved ones (a layout saved without filters keeps the band's).</summary>
+		private static void LoadColumnFilters(UltraGridBand band, System.Xml.Linq.XElement bandElement)
+		{
+			System.Xml.Linq.XElement filters = bandElement.Element("ColumnFilters");
+			if (filters == null)
+				return;
+			band.ColumnFilters.ClearAllFilters();
+			band.ColumnFilters.LogicalOperator = (FilterLogicalOperator)Enum.Parse(typeof(FilterLogicalOperator), (string)filters.Attribute("LogicalOperator"));
+			foreach (System.Xml.Linq.XElement condition in filters.Elements("Condition"))
+			{
+				if (!band.Columns.Exists((string)condition.Attribute("Column")))
+					continue;
+				ColumnFilter filter = band.ColumnFilters[(string)condition.Attribute("Column")];
+				filter.LogicalOperator = (FilterLogicalOperator)Enum.Parse(typeof(FilterLogicalOperator), (string)condition.Attribute("LogicalOperator"));
+				Type type = Type.GetType((string)condition.Attribute("Type")) ?? typeof(string);
+				object value = Convert.ChangeType((string)condition.Attribute("Value"), type, System.Globalization.CultureInfo.InvariantCulture);
+				filter.FilterConditions.Add((FilterComparisionOperator)Enum.Parse(typeof(FilterComparisionOperator), (string)condition.Attribute("Operator")), value);
+			}
+		}
+
 		/// <summary>A shallow copy, except that it has its own copy of the override's settings (so loading it back restores them).</summary>
 		public object Clone()
 		{
 			UltraGridLayout clone = (UltraGridLayout)this.MemberwiseClone();
 			clone.@override = new UltraGridOverride { Layout = clone };
 			clone.Load(this, PropertyCategories.All);
+			// The bands are shared with the copy; their sorted and group-by columns are copied as they are now.
+			clone.sortedColumnsCopy = this.sortedColumnsCopy ?? new System.Collections.Generic.List<System.Collections.Generic.List<System.Tuple<string, bool, bool>>>(
+				System.Linq.Enumerable.Select(System.Linq.Enumerable.Cast<UltraGridBand>(this.bands), b => System.Linq.Enumerable.ToList(System.Linq.Enumerable.Select(b.SortedColumns, c => System.Tuple.Create(c.Key, c.SortIndicator == SortIndicator.Descending, c.IsGroupByColumn)))));
 			return clone;
 		}
+
+		/// <summary>For a copy made by Clone, each band's sorted columns (key, descending, group-by) when it was made.</summary>
+		private System.Collections.Generic.List<System.Collections.Generic.List<System.Tuple<string, bool, bool>>> sortedColumnsCopy;
 
 		void ISerializable.GetObjectData(SerializationInfo info, StreamingContext context)
 		{
@@ -309,6 +365,15 @@ namespace Infragistics.Win.UltraWinGrid
 			foreach (System.Reflection.PropertyInfo property in typeof(UltraGridOverride).GetProperties())
 				if (property.CanRead && property.CanWrite && property.GetIndexParameters().Length == 0)
 					property.SetValue(this.Override, property.GetValue(layout.Override, null), null);
+			// A copy made by Clone puts the bands' sorted and group-by columns back as they were.
+			for (int i = 0; layout.sortedColumnsCopy != null && i < layout.sortedColumnsCopy.Count && i < this.bands.Count; i++)
+			{
+				UltraGridBand band = this.bands[i];
+				band.SortedColumns.Clear();
+				foreach (System.Tuple<string, bool, bool> sorted in layout.sortedColumnsCopy[i])
+					if (band.Columns.Exists(sorted.Item1))
+						band.SortedColumns.Add(sorted.Item1, sorted.Item2, sorted.Item3);
+			}
 		}
 	}
 }

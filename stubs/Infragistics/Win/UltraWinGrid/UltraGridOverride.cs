@@ -13,11 +13,14 @@ namespace Infragistics.Win.UltraWinGrid
 		public UIElementBorderStyle BorderStyleSummaryFooterCaption { get; set; }
 		public DefaultableBoolean CellMultiLine { get; set; }
 		public FilterEvaluationTrigger FilterEvaluationTrigger { get; set; }
-		public FilterOperatorLocation FilterOperatorLocation { get; set; }
+		public FilterOperatorLocation FilterOperatorLocation { get { return this.filterOperatorLocation; } set { this.filterOperatorLocation = value; this.Repaint(); } }
+		private FilterOperatorLocation filterOperatorLocation;
 		public FilterOperatorDropDownItems FilterOperatorDropDownItems { get; set; }
-		public FilterClearButtonLocation FilterClearButtonLocation { get; set; }
+		public FilterClearButtonLocation FilterClearButtonLocation { get { return this.filterClearButtonLocation; } set { this.filterClearButtonLocation = value; this.Repaint(); } }
+		private FilterClearButtonLocation filterClearButtonLocation;
 		public FilterOperandStyle FilterOperandStyle { get; set; }
-		public string FilterRowPrompt { get; set; }
+		public string FilterRowPrompt { get { return this.filterRowPrompt; } set { this.filterRowPrompt = value; this.Repaint(); } }
+		private string filterRowPrompt;
 		public Appearance FilterRowAppearance { get; set; } = new Appearance();
 		public Appearance FilterRowAppearanceActive { get; set; } = new Appearance();
 		public Appearance FilterCellAppearance { get; set; } = new Appearance();
@@ -47,8 +50,10 @@ namespace Infragistics.Win.UltraWinGrid
 		public TextOrientationInfo ColumnHeaderTextOrientation { get; set; }
 		public TextOrientationInfo GroupHeaderTextOrientation { get; set; }
 		public string NullText { get; set; }
-		public RowFilterAction RowFilterAction { get; set; }
-		public RowFilterMode RowFilterMode { get; set; }
+		public RowFilterAction RowFilterAction { get { return this.rowFilterAction; } set { this.rowFilterAction = value; this.Repaint(); } }
+		private RowFilterAction rowFilterAction;
+		public RowFilterMode RowFilterMode { get { return this.rowFilterMode; } set { this.rowFilterMode = value; this.Repaint(); } }
+		private RowFilterMode rowFilterMode;
 		public Appearance FilteredInCellAppearance { get; set; } = new Appearance();
 		public Appearance FilteredOutCellAppearance { get; set; } = new Appearance();
 		public Appearance FilteredInRowAppearance { get; set; } = new Appearance();
@@ -78,6 +83,13 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			get { return this.headerCheckBoxSynchronization; }
 			set { if (this.headerCheckBoxSynchronization != value) { this.headerCheckBoxSynchronization = value; this.NotifyChanged(PropertyIds.HeaderCheckBoxSynchronization); } }
+		}
+
+		/// <summary>The layout's grid redraws with a changed filter setting.</summary>
+		private void Repaint()
+		{
+			if (this.Layout != null && this.Layout.Grid != null)
+				this.Layout.Grid.Invalidate();
 		}
 
 		private void NotifyChanged(PropertyIds id)
@@ -132,8 +144,10 @@ namespace Infragistics.Win.UltraWinGrid
 		public DefaultableBoolean AllowDelete { get; set; }
 		public DefaultableBoolean ActiveAppearancesEnabled { get; set; }
 		public DefaultableBoolean SelectedAppearancesEnabled { get; set; }
-		public DefaultableBoolean AllowRowFiltering { get; set; }
-		public FilterUIType FilterUIType { get; set; }
+		public DefaultableBoolean AllowRowFiltering { get { return this.allowRowFiltering; } set { this.allowRowFiltering = value; this.Repaint(); } }
+		private DefaultableBoolean allowRowFiltering;
+		public FilterUIType FilterUIType { get { return this.filterUIType; } set { this.filterUIType = value; this.Repaint(); } }
+		private FilterUIType filterUIType;
 		public IFilterUIProvider FilterUIProvider { get; set; }
 		public FilterOperatorDefaultValue FilterOperatorDefaultValue { get; set; }
 		public SelectType SelectTypeRow { get; set; }

@@ -53,6 +53,12 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
+		/// <summary>Sets the expansion without raising the expansion events (a group-by row's initial state).</summary>
+		internal void SetExpanded(bool value)
+		{
+			this.expanded = value;
+		}
+
 		/// <summary>A plain stand-in: the row keeps its height.</summary>
 		public void PerformAutoSize()
 		{
@@ -64,6 +70,8 @@ namespace Infragistics.Win.UltraWinGrid
 			get
 			{
 				List<RowsCollection> all = new List<RowsCollection>();
+				if (this is UltraGridGroupByRow)
+					all.Add(((UltraGridGroupByRow)this).Rows);
 				if (this.ListObject == null)
 					return all;
 				foreach (UltraGridBand childBand in this.Grid.DisplayLayout.Bands)
@@ -252,10 +260,10 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.ParentCollection == null ? -1 : this.ParentCollection.IndexOf(this); }
 		}
 
-		/// <summary>Whether the band's column filters leave the row out (a data row only).</summary>
+		/// <summary>Whether the column filters that apply to its rows (the band's, or its sibling rows' own) leave the row out (a data row only).</summary>
 		internal bool IsFilteredOut
 		{
-			get { return this.ListObject != null && this.ParentCollection != null && !this.Band.ColumnFilters.MeetsCriteria(this); }
+			get { return this.ListObject != null && this.ParentCollection != null && !(this.Grid != null ? this.Grid.ColumnFiltersOf(this.ParentCollection) : this.Band.ColumnFilters).MeetsCriteria(this); }
 		}
 
 		/// <summary>The number of rows above this one in the parent chain (0 for a top row).</summary>
@@ -285,7 +293,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Hidden itself, in a hidden band, or left out by a filter where the grid hides such rows.</summary>
 		public bool HiddenResolved
 		{
-			get { return this.Hidden || this.Band.HiddenResolved || (this.IsFilteredOut && this.Grid != null && this.Grid.HidesFilteredOutRows(this.Band)); }
+			get { return this.Hidden || this.Band.HiddenResolved || (this.IsFilteredOut && this.Grid != null && this.Grid.HidesFilteredOutRows(this.Band)) || (this is UltraGridGroupByRow && ((UltraGridGroupByRow)this).HasNoShownRows); }
 		}
 
 		public int Height { get; set; } = 20;
@@ -413,15 +421,15 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return new ChildBandsCollection(this); }
 		}
 		public string ToolTipText { get; set; }
-		private bool isCardCompressed;
+		private bool? isCardCompressed;
 
-		/// <summary>A change (as the card's expansion button does) raises the grid's BeforeCardCompressedStateChanged (a cancel keeps the state) and then AfterCardCompressedStateChanged.</summary>
+		/// <summary>Until set, the card of a band whose card style is Compressed is compressed. A change (as the card's caption button does) raises the grid's BeforeCardCompressedStateChanged (a cancel keeps the state) and then AfterCardCompressedStateChanged.</summary>
 		public bool IsCardCompressed
 		{
-			get { return this.isCardCompressed; }
+			get { return this.isCardCompressed ?? (this.Band != null && this.Band.CardSettings.Style == CardStyle.Compressed); }
 			set
 			{
-				if (value == this.isCardCompressed)
+				if (value == this.IsCardCompressed)
 					return;
 				if (this.Grid != null && !this.Grid.OnBeforeCardCompressedStateChanged(this, value ? CardCompressedState.Compressed : CardCompressedState.Expanded))
 					return;

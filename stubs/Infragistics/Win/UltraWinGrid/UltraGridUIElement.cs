@@ -46,6 +46,10 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 				this.ChildElements.Add(rowElement);
 			}
+			// Row selectors and preview lines.
+			grid.AddRowPartElements(this);
+			// A group-by row element for each group-by row in view.
+			grid.AddGroupByRowElements(this);
 		}
 	}
 }

@@ -41,13 +41,19 @@ namespace Infragistics.Win.UltraWinListView
 		{
 			item.Control = this.control;
 			this.items.Add(item);
+			// The list shows the added item at once.
+			if (this.control != null)
+				this.control.Invalidate();
 		}
 
 		public void Clear()
 		{
 			this.items.Clear();
 			if (this.control != null)
+			{
 				this.control.SelectedItems.Clear();
+				this.control.Invalidate();
+			}
 		}
 
 		/// <summary>Removes the item (and from the selection).</summary>
@@ -55,7 +61,10 @@ namespace Infragistics.Win.UltraWinListView
 		{
 			this.items.Remove(item);
 			if (this.control != null)
+			{
 				this.control.SelectedItems.Remove(item);
+				this.control.Invalidate();
+			}
 		}
 
 		public void AddRange(UltraListViewItem[] items)

@@ -17,7 +17,8 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		public DateButtonsCollection DateButtons { get; } = new DateButtonsCollection();
 		public int NonAutoSizeHeight { get; set; }
-		public bool AllowNull { get; set; }
+		/// <summary>Whether the date may be empty: a null Value, or Delete or Backspace pressed in the control, empties it.</summary>
+		public bool AllowNull { get; set; } = true;
 		public UltraCalendarInfo CalendarInfo { get; set; }
 		public bool SpinButtonsVisible { get; set; }
 		public SpinButtonIntervalSettings SpinButtonIntervalSettings { get; } = new SpinButtonIntervalSettings();
@@ -33,19 +34,81 @@ namespace Infragistics.Win.UltraWinSchedule
 			set { this.CustomFormat = value; }
 		}
 
-		/// <summary>The date; a change raises ValueChanged.</summary>
+		private bool isNull, settingValue;
+
+		/// <summary>The date (null while the control is empty); a change raises ValueChanged.</summary>
 		public new object Value
 		{
-			get { return base.Value; }
+			get { return this.isNull ? null : (object)base.Value; }
 			set
 			{
+				if ((value == null || value is DBNull) && this.AllowNull)
+				{
+					if (!this.isNull)
+					{
+						this.isNull = true;
+						this.settingValue = true;
+						this.OnValueChanged(EventArgs.Empty);
+						this.settingValue = false;
+					}
+					return;
+				}
+				bool wasNull = this.isNull;
+				this.isNull = false;
 				// The picker holds only the dates between its MinDate and MaxDate; a date outside them is held at the nearer one.
 				DateTime date = Convert.ToDateTime(value);
+				DateTime previous = base.Value;
 				base.Value = date < this.MinDate ? this.MinDate : date > this.MaxDate ? this.MaxDate : date;
+				if (wasNull && previous == base.Value)
+					this.OnValueChanged(EventArgs.Empty);
 			}
 		}
 
-		public string NullDateLabel { get; set; }
+		/// <summary>A date the user picks or types fills an empty control again; every change redraws it.</summary>
+		protected override void OnValueChanged(EventArgs eventargs)
+		{
+			if (!this.settingValue)
+				this.isNull = false;
+			this.Invalidate();
+			base.OnValueChanged(eventargs);
+		}
+
+		/// <summary>Delete or Backspace empties the control where it allows no date.</summary>
+		protected override void OnKeyDown(System.Windows.Forms.KeyEventArgs e)
+		{
+			if ((e.KeyCode == System.Windows.Forms.Keys.Delete || e.KeyCode == System.Windows.Forms.Keys.Back) && this.AllowNull && !this.ReadOnly)
+			{
+				this.Value = null;
+				e.Handled = true;
+				return;
+			}
+			base.OnKeyDown(e);
+		}
+
+		/// <summary>An empty control shows its NullDateLabel (nothing by default) where the date shows.</summary>
+		protected override void OnPaint(System.Windows.Forms.PaintEventArgs e)
+		{
+			base.OnPaint(e);
+			if (!this.isNull)
+				return;
+			System.Drawing.Rectangle text = new System.Drawing.Rectangle(2, 2, Math.Max(0, this.ClientSize.Width - System.Windows.Forms.SystemInformation.VerticalScrollBarWidth - 6), Math.Max(0, this.ClientSize.Height - 4));
+			e.Graphics.FillRectangle(System.Drawing.SystemBrushes.Window, text);
+			System.Windows.Forms.TextRenderer.DrawText(e.Graphics, this.NullDateLabel ?? string.Empty, this.Font, text, System.Drawing.SystemColors.WindowText,
+				System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.SingleLine);
+		}
+
+		private string nullDateLabel;
+
+		/// <summary>What the control shows while empty; a change redraws it.</summary>
+		public string NullDateLabel
+		{
+			get { return this.nullDateLabel; }
+			set
+			{
+				this.nullDateLabel = value;
+				this.Invalidate();
+			}
+		}
 		public Appearance Appearance { get; set; } = new Appearance();
 		public UltraCalendarLook CalendarLook { get; set; }
 		public new bool ReadOnly { get; set; }

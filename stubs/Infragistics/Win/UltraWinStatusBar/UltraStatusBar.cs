@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a status bar (drawn plainly: its text and its panels' texts side by side, on its appearance's back colour).
+// Stand-in for the vendor control library (not its code): a status bar (drawn plainly: its text, then its panels side by side in their widths, on its appearance's back colour).
 using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
@@ -40,6 +40,48 @@ namespace Infragistics.Win.UltraWinStatusBar
 			this.Invalidate();
 		}
 
+		/// <summary>
+		/// The places of the visible panels, left to right after the bar's own text: a panel is its Width wide (Automatic: its
+		/// text's width when wider), and the Spring panels share what is left of the bar.
+		/// </summary>
+		private System.Collections.Generic.List<System.Tuple<UltraStatusPanel, Rectangle>> LayPanels(Graphics g)
+		{
+			var places = new System.Collections.Generic.List<System.Tuple<UltraStatusPanel, Rectangle>>();
+			int start = string.IsNullOrEmpty(this.Text) ? 0 : TextRenderer.MeasureText(g, this.Text, this.Font).Width + 12;
+			int[] widths = new int[this.panels.Count];
+			int used = start, springs = 0;
+			for (int i = 0; i < this.panels.Count; i++)
+			{
+				UltraStatusPanel panel = this.panels[i];
+				if (!panel.Visible)
+					continue;
+				int text = TextRenderer.MeasureText(g, panel.DisplayText ?? string.Empty, this.Font).Width + 8;
+				widths[i] = panel.SizingMode == PanelSizingMode.Automatic ? System.Math.Max(panel.Width, text) : panel.Width > 0 ? panel.Width : text;
+				if (panel.SizingMode == PanelSizingMode.Spring)
+					springs++;
+				else
+					used += widths[i];
+			}
+			int x = start, spare = System.Math.Max(0, this.ClientSize.Width - used);
+			for (int i = 0; i < this.panels.Count; i++)
+			{
+				UltraStatusPanel panel = this.panels[i];
+				if (!panel.Visible)
+					continue;
+				int width = panel.SizingMode == PanelSizingMode.Spring ? System.Math.Max(widths[i], spare / springs) : widths[i];
+				places.Add(System.Tuple.Create(panel, new Rectangle(x, 0, width, this.ClientSize.Height)));
+				x += width;
+			}
+			return places;
+		}
+
+		protected override void OnResize(System.EventArgs e)
+		{
+			base.OnResize(e);
+			this.Invalidate();
+		}
+
+		/// <summary>Draws the bar's text and each panel sunken in its place: its text, or the control it holds (a Control panel) put there.</summary>
 		protected override void OnPaint(PaintEventArgs e)
 		{
 			if (!this.Appearance.BackColor.IsEmpty)
@@ -47,19 +89,24 @@ namespace Infragistics.Win.UltraWinStatusBar
 					e.Graphics.FillRectangle(back, this.ClientRectangle);
 			base.OnPaint(e);
 			Color fore = this.Appearance.ForeColor.IsEmpty ? this.ForeColor : this.Appearance.ForeColor;
-			int x = 2;
 			if (!string.IsNullOrEmpty(this.Text))
+				TextRenderer.DrawText(e.Graphics, this.Text, this.Font, new Point(2, 4), fore);
+			foreach (var place in this.LayPanels(e.Graphics))
 			{
-				TextRenderer.DrawText(e.Graphics, this.Text, this.Font, new Point(x, 4), fore);
-				x += TextRenderer.MeasureText(this.Text, this.Font).Width + 12;
-			}
-			foreach (UltraStatusPanel panel in this.panels)
-			{
-				string text = panel.DisplayText;
-				if (!panel.Visible || string.IsNullOrEmpty(text))
+				UltraStatusPanel panel = place.Item1;
+				Rectangle bounds = place.Item2;
+				ControlPaint.DrawBorder3D(e.Graphics, Rectangle.Inflate(bounds, -1, -1), Border3DStyle.SunkenOuter);
+				if (panel.Style == PanelStyle.Control && panel.Control != null)
+				{
+					Rectangle inside = Rectangle.Inflate(bounds, -2 - panel.Padding.Width, -2 - panel.Padding.Height);
+					if (panel.Control.Parent != this)
+						this.Controls.Add(panel.Control);
+					if (panel.Control.Bounds != inside)
+						panel.Control.Bounds = inside;
 					continue;
-				TextRenderer.DrawText(e.Graphics, text, this.Font, new Point(x, 4), fore);
-				x += TextRenderer.MeasureText(text, this.Font).Width + 12;
+				}
+				TextRenderer.DrawText(e.Graphics, panel.DisplayText, this.Font, Rectangle.Inflate(bounds, -4, 0), fore,
+					TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.EndEllipsis);
 			}
 		}
 	}

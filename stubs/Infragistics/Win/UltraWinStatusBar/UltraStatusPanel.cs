@@ -89,7 +89,10 @@ namespace Infragistics.Win.UltraWinStatusBar
 				switch (this.Style)
 				{
 					case PanelStyle.DateTime:
+					case PanelStyle.Date:
 						return System.DateTime.Now.ToShortDateString();
+					case PanelStyle.Time:
+						return System.DateTime.Now.ToShortTimeString();
 					case PanelStyle.CharacterPosition:
 						System.Windows.Forms.TextBoxBase box = this.control as System.Windows.Forms.TextBoxBase;
 						if (box == null)

@@ -175,7 +175,7 @@ namespace Infragistics.Win.UltraWinTabControl
 				bool selected = tab == this.selectedTab;
 				if (selected)
 				{
-					tab.TabPage.Bounds = new Rectangle(1, HeaderHeight + 1, Math.Max(0, this.Width - 2), Math.Max(0, this.Height - HeaderHeight - 2));
+					tab.TabPage.Bounds = new Rectangle(1, this.TabRowsHeight + 1, Math.Max(0, this.Width - 2), Math.Max(0, this.Height - this.TabRowsHeight - 2));
 					tab.TabPage.BringToFront();
 					// The shared controls show on whichever page is selected.
 					foreach (Control shared in this.SharedControls)
@@ -198,16 +198,29 @@ namespace Infragistics.Win.UltraWinTabControl
 			}
 		}
 
+		/// <summary>The tab's caption bounds: one row, or with a multi-row layout style rows of TabsPerRow tabs (MultiRowTabsPerRow) or as many as fit.</summary>
 		private Rectangle GetTabRectangle(int index)
 		{
-			int x = 0;
+			int x = 0, y = 0;
+			bool perRow = this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowTabsPerRow && this.TabsPerRow > 0;
 			for (int i = 0; ; i++)
 			{
-				int width = TextRenderer.MeasureText(this.Tabs[i].Text ?? string.Empty, this.Font).Width + 20;
+				int width = perRow ? Math.Max(1, this.Width / this.TabsPerRow) : TextRenderer.MeasureText(this.Tabs[i].Text ?? string.Empty, this.Font).Width + 20;
+				if (this.IsMultiRow && i > 0 && (perRow ? i % this.TabsPerRow == 0 : x + width > this.Width))
+				{
+					x = 0;
+					y += HeaderHeight;
+				}
 				if (i == index)
-					return new Rectangle(x, 0, width, HeaderHeight);
+					return new Rectangle(x, y, width, HeaderHeight);
 				x += width;
 			}
+		}
+
+		/// <summary>The height of the tab caption rows above the page.</summary>
+		private int TabRowsHeight
+		{
+			get { return this.IsMultiRow && this.Tabs.Count > 0 ? this.GetTabRectangle(this.Tabs.Count - 1).Bottom : HeaderHeight; }
 		}
 
 		protected override void OnResize(EventArgs e)

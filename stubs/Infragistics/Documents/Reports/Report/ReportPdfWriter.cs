@@ -395,13 +395,17 @@ namespace Infragistics.Documents.Reports.Report
 			float textX = x + text.Margins.Left;
 			XFont font = GetFont(text.Style, text.Content);
 			List<string> lines = WrapLines(text.Content, font, inner - 2, measure);
-			float lineHeight = (float)font.GetHeight() + text.Interval;
+			float lineHeight = (float)LineFont(text, font).GetHeight() + text.Interval;
 			AddSpace(strips, text.Margins.Top);
 			if (text.Paddings.Top > 0)
 				strips.Add(new Strip { Height = text.Paddings.Top, Draw = (g, y) => DrawBackground(g, text, new XRect(textX, y, textWidth, text.Paddings.Top)) });
+			int lineStart = 0;
 			foreach (string line in lines)
 			{
 				string value = line;
+				lineStart = Math.Max(0, text.Content.IndexOf(line, lineStart, StringComparison.Ordinal));
+				List<Tuple<int, int, Text.Style>> runs = text.Runs.ConvertAll(r => Tuple.Create(r.Item1 - lineStart, r.Item2, r.Item3));
+				lineStart += line.Length;
 				strips.Add(new Strip
 				{
 					Height = lineHeight,
@@ -410,7 +414,7 @@ namespace Infragistics.Documents.Reports.Report
 						DrawBackground(g, text, new XRect(textX, y, textWidth, lineHeight));
 						if (text.Heading != TextHeading.None && (object)value == (object)lines[0] && g.PdfPage != null)
 							g.PdfPage.Owner.Outlines.Add(text.Content.Replace("\n", " "), g.PdfPage);
-						Text.TextElement lineText = new Text.TextElement(value) { Style = text.Style, Alignment = text.RawAlignment, Links = text.Links };
+						Text.TextElement lineText = new Text.TextElement(value) { Style = text.Style, Alignment = text.RawAlignment, Links = text.Links, Runs = runs };
 						DrawText(g, lineText, new XRect(textX + text.Paddings.Left, y, inner, lineHeight), null);
 					}
 				});
@@ -550,7 +554,7 @@ namespace Infragistics.Documents.Reports.Report
 		private static float MeasureWrapped(Text.TextElement text, float width, XGraphics measure)
 		{
 			XFont font = GetFont(text.Style, text.Content);
-			return (float)(font.GetHeight() * WrapLines(text.Content, font, width - 2, measure).Count) + 2;
+			return (float)(LineFont(text, font).GetHeight() * WrapLines(text.Content, font, width - 2, measure).Count) + 2;
 		}
 
 		private static void DrawBackground(XGraphics g, ReportElement element, XRect rect)
@@ -1134,6 +1138,53 @@ namespace Infragistics.Documents.Reports.Report
 				new XPdfFontOptions(ansi ? PdfFontEncoding.WinAnsi : PdfFontEncoding.Unicode));
 		}
 
+		/// <summary>The line (starting at lineStart in the text's content) cut where the text's runs in a style of their own start and end: each piece with that style (null: the text's style).</summary>
+		private static List<KeyValuePair<string, Text.Style>> Pieces(string line, int lineStart, Text.TextElement text)
+		{
+			List<KeyValuePair<string, Text.Style>> pieces = new List<KeyValuePair<string, Text.Style>>();
+			int at = 0;
+			foreach (Tuple<int, int, Text.Style> run in text.Runs)
+			{
+				int from = Math.Max(run.Item1 - lineStart, at), to = Math.Min(run.Item1 + run.Item2 - lineStart, line.Length);
+				if (to <= from)
+					continue;
+				if (from > at)
+					pieces.Add(new KeyValuePair<string, Text.Style>(line.Substring(at, from - at), null));
+				pieces.Add(new KeyValuePair<string, Text.Style>(line.Substring(from, to - from), run.Item3));
+				at = to;
+			}
+			if (at < line.Length)
+				pieces.Add(new KeyValuePair<string, Text.Style>(line.Substring(at), null));
+			return pieces;
+		}
+
+		/// <summary>The width of the text, each piece in its own font.</summary>
+		private static double MeasurePieces(XGraphics g, string line, int lineStart, Text.TextElement text, XFont font)
+		{
+			double width = 0;
+			foreach (KeyValuePair<string, Text.Style> piece in Pieces(line, lineStart, text))
+				width += g.MeasureString(piece.Key, piece.Value == null ? font : GetFont(piece.Value, piece.Key)).Width;
+			return width;
+		}
+
+		/// <summary>The tallest of the text's font and the fonts of its runs (its lines are that high).</summary>
+		private static XFont LineFont(Text.TextElement text, XFont font)
+		{
+			foreach (Tuple<int, int, Text.Style> run in text.Runs)
+			{
+				XFont runFont = GetFont(run.Item3, string.Empty);
+				if (runFont.GetHeight() > font.GetHeight())
+					font = runFont;
+			}
+			return font;
+		}
+
+		/// <summary>The height of the font above its baseline.</summary>
+		private static double Ascent(XFont font)
+		{
+			return font.GetHeight() * font.CellAscent / font.CellSpace;
+		}
+
 		/// <summary>Writes the text wrapped to the rectangle less a point each side, aligned in it, clipped to it.</summary>
 		private static void DrawText(XGraphics g, Text.TextElement text, XRect rect, ContentAlignment cellAlignment)
 		{
@@ -1148,7 +1199,8 @@ namespace Infragistics.Documents.Reports.Report
 			Alignment vertical = text.RawAlignment != null ? text.RawAlignment.Vertical : cellAlignment != null ? cellAlignment.Vertical : Alignment.Top;
 			XRect inner = new XRect(rect.X + 1, rect.Y, Math.Max(0, rect.Width - 2), rect.Height);
 			List<string> lines = WrapLines(content, font, inner.Width, g);
-			double lineHeight = font.GetHeight();
+			XFont lineFont = LineFont(text, font);
+			double lineHeight = lineFont.GetHeight();
 			double blockHeight = lineHeight * lines.Count;
 			double y = vertical == Alignment.Middle ? inner.Y + (inner.Height - blockHeight) / 2 : vertical == Alignment.Bottom ? inner.Bottom - blockHeight : inner.Y + 1;
 			XStringFormat format = new XStringFormat();
@@ -1156,22 +1208,40 @@ namespace Infragistics.Documents.Reports.Report
 			format.LineAlignment = XLineAlignment.Near;
 			XGraphicsState state = g.Save();
 			g.IntersectClip(rect);
+			int lineStart = 0;
 			foreach (string line in lines)
 			{
-				g.DrawString(line, font, brush ?? XBrushes.Black, new XRect(inner.X, y, inner.Width, lineHeight), format);
+				lineStart = Math.Max(0, content.IndexOf(line, lineStart, StringComparison.Ordinal));
+				double lineWidth = MeasurePieces(g, line, lineStart, text, font);
+				double start = format.Alignment == XStringAlignment.Center ? inner.X + (inner.Width - lineWidth) / 2 : format.Alignment == XStringAlignment.Far ? inner.Right - lineWidth : inner.X;
+				if (text.Runs.Count == 0)
+					g.DrawString(line, font, brush ?? XBrushes.Black, new XRect(inner.X, y, inner.Width, lineHeight), format);
+				else
+				{
+					// Texts added with a style of their own are written in it, on the line's baseline.
+					double x = start;
+					foreach (KeyValuePair<string, Text.Style> piece in Pieces(line, lineStart, text))
+					{
+						XFont pieceFont = piece.Value == null ? font : GetFont(piece.Value, piece.Key);
+						XBrush pieceBrush = piece.Value == null || piece.Value.Brush == null ? brush ?? XBrushes.Black : ToXBrush(piece.Value.Brush, rect);
+						double width = g.MeasureString(piece.Key, pieceFont).Width;
+						double top = y + Ascent(lineFont) - Ascent(pieceFont);
+						g.DrawString(piece.Key, pieceFont, pieceBrush, new XRect(x, top, width + 1, lineHeight), XStringFormats.TopLeft);
+						x += width;
+					}
+				}
 				// A linked text on the line becomes a link to its address (targets inside the document stay plain text).
 				foreach (KeyValuePair<string, Hyperlink> link in text.Links)
 				{
 					int at = link.Key.Length > 0 && link.Value.Url != null && !link.Value.Local && !link.Value.Url.StartsWith("#") ? line.IndexOf(link.Key, StringComparison.Ordinal) : -1;
 					if (at < 0 || g.PdfPage == null)
 						continue;
-					double lineWidth = g.MeasureString(line, font).Width;
-					double start = format.Alignment == XStringAlignment.Center ? inner.X + (inner.Width - lineWidth) / 2 : format.Alignment == XStringAlignment.Far ? inner.Right - lineWidth : inner.X;
-					double left = start + (at > 0 ? g.MeasureString(line.Substring(0, at), font).Width : 0);
+					double left = start + (at > 0 ? MeasurePieces(g, line.Substring(0, at), lineStart, text, font) : 0);
 					double pageHeight = g.PdfPage.Height.Point;
-					g.PdfPage.AddWebLink(new PdfRectangle(new XPoint(left, pageHeight - y - lineHeight), new XPoint(left + g.MeasureString(link.Key, font).Width, pageHeight - y)), link.Value.Url);
+					g.PdfPage.AddWebLink(new PdfRectangle(new XPoint(left, pageHeight - y - lineHeight), new XPoint(left + MeasurePieces(g, link.Key, lineStart + at, text, font), pageHeight - y)), link.Value.Url);
 				}
 				y += lineHeight;
+				lineStart += line.Length;
 			}
 			g.Restore(state);
 		}

@@ -10,6 +10,20 @@ namespace Infragistics.Win.SupportDialogs.FilterUIProvider
 		public event System.EventHandler<AfterMenuPopulateEventArgs> AfterMenuPopulate;
 		public event System.EventHandler<ButtonToolClickEventArgs> ButtonToolClick;
 
+		/// <summary>Raised by the grid once the column's filter menu has its items, which the handler can change.</summary>
+		internal void OnAfterMenuPopulate(AfterMenuPopulateEventArgs e)
+		{
+			if (this.AfterMenuPopulate != null)
+				this.AfterMenuPopulate(this, e);
+		}
+
+		/// <summary>Raised by the grid when a button item of the filter menu is clicked.</summary>
+		internal void OnButtonToolClick(ButtonToolClickEventArgs e)
+		{
+			if (this.ButtonToolClick != null)
+				this.ButtonToolClick(this, e);
+		}
+
 		public UltraGridFilterUIProvider()
 		{
 		}

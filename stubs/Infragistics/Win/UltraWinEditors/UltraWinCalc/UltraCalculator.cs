@@ -1,12 +1,36 @@
-// Stand-in for the vendor control library (not its code): a calculator control (a plain control that keeps its value).
+// Stand-in for the vendor control library (not its code): a calculator (a display over plain buttons).
 using System.ComponentModel;
+using System.Drawing;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 {
+	/// <summary>
+	/// The display (the control's Text) over a grid of buttons: digits, point, the four operations, equals and clear. Pressing
+	/// them, or typing their keys (Enter for equals), works the result out in the display; each press raises AfterButtonClicked.
+	/// </summary>
 	public class UltraCalculator : Control, ISupportInitialize
 	{
-		/// <summary>Raised after a calculator button was pressed (the stand-in computes nothing itself).</summary>
+		private static readonly string[] Keys = { "7", "8", "9", "/", "4", "5", "6", "*", "1", "2", "3", "-", "0", ".", "=", "+", "C" };
+		private const int DisplayHeight = 24;
+		private readonly Button[] buttons = new Button[Keys.Length];
+		private decimal? kept;
+		private string operation;
+		private bool startNumber = true, pressing;
+
+		public UltraCalculator()
+		{
+			for (int i = 0; i < Keys.Length; i++)
+			{
+				string key = Keys[i];
+				this.buttons[i] = new Button { Text = key, TabStop = false };
+				this.buttons[i].Click += (sender, e) => this.Press(key);
+			}
+			this.Controls.AddRange(this.buttons);
+			this.Text = "0";
+		}
+
+		/// <summary>Raised after a calculator button was pressed.</summary>
 		public event System.EventHandler<CalculatorButtonEventArgs> AfterButtonClicked;
 
 		protected virtual void OnAfterButtonClicked(CalculatorButtonEventArgs e)
@@ -23,6 +47,96 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 				decimal number;
 				return decimal.TryParse(this.Text, out number) ? (object)number : this.Text;
 			}
+		}
+
+		/// <summary>Presses the button of the key: a digit or point adds to the number shown, an operation or equals works out what is pending, C clears.</summary>
+		private void Press(string key)
+		{
+			this.pressing = true;
+			try
+			{
+				decimal shown;
+				decimal.TryParse(this.Text, out shown);
+				if (char.IsDigit(key[0]) || key == ".")
+				{
+					if (this.startNumber)
+						this.Text = key == "." ? "0." : key;
+					else if (key != "." || !this.Text.Contains("."))
+						this.Text += key;
+					this.startNumber = false;
+				}
+				else if (key == "C")
+				{
+					this.Text = "0";
+					this.kept = null;
+					this.operation = null;
+					this.startNumber = true;
+				}
+				else
+				{
+					if (this.kept.HasValue && this.operation != null && !this.startNumber)
+					{
+						decimal result = this.operation == "+" ? this.kept.Value + shown : this.operation == "-" ? this.kept.Value - shown
+							: this.operation == "*" ? this.kept.Value * shown : shown == 0 ? 0 : this.kept.Value / shown;
+						this.Text = result.ToString();
+						shown = result;
+					}
+					this.kept = shown;
+					this.operation = key == "=" ? null : key;
+					this.startNumber = true;
+				}
+			}
+			finally
+			{
+				this.pressing = false;
+			}
+			this.OnAfterButtonClicked(new CalculatorButtonEventArgs(new CalculatorButton(0) { Key = key, Text = key }));
+		}
+
+		/// <summary>A display set from outside starts a new calculation from it.</summary>
+		protected override void OnTextChanged(System.EventArgs e)
+		{
+			base.OnTextChanged(e);
+			if (!this.pressing)
+			{
+				this.kept = null;
+				this.operation = null;
+				this.startNumber = true;
+			}
+			this.Invalidate();
+		}
+
+		protected override void OnKeyPress(KeyPressEventArgs e)
+		{
+			base.OnKeyPress(e);
+			string key = e.KeyChar == '\r' ? "=" : char.ToUpperInvariant(e.KeyChar).ToString();
+			if (System.Array.IndexOf(Keys, key) >= 0)
+			{
+				this.Press(key);
+				e.Handled = true;
+			}
+		}
+
+		/// <summary>The display row holds C at its right; the other buttons fill the rest in four rows of four.</summary>
+		protected override void OnLayout(LayoutEventArgs levent)
+		{
+			base.OnLayout(levent);
+			if (this.buttons[Keys.Length - 1] == null)
+				return;
+			int width = this.ClientSize.Width / 4, height = System.Math.Max(1, (this.ClientSize.Height - DisplayHeight) / 4);
+			for (int i = 0; i < 16; i++)
+				this.buttons[i].Bounds = new Rectangle(i % 4 * width, DisplayHeight + i / 4 * height, width, height);
+			this.buttons[16].Bounds = new Rectangle(3 * width, 0, width, DisplayHeight);
+		}
+
+		protected override void OnPaint(PaintEventArgs e)
+		{
+			base.OnPaint(e);
+			Rectangle display = new Rectangle(2, 2, System.Math.Max(0, this.ClientSize.Width / 4 * 3 - 4), DisplayHeight - 4);
+			e.Graphics.FillRectangle(SystemBrushes.Window, display);
+			ControlPaint.DrawBorder3D(e.Graphics, display, Border3DStyle.Sunken);
+			TextRenderer.DrawText(e.Graphics, this.Text, this.Font, Rectangle.Inflate(display, -3, 0), SystemColors.WindowText,
+				TextFormatFlags.Right | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine);
 		}
 
 		void ISupportInitialize.BeginInit()

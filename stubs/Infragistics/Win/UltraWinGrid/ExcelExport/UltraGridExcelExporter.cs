@@ -142,6 +142,14 @@ namespace Infragistics.Win.UltraWinGrid.ExcelExport
 				processRowParams.SkipDescendants = true;
 				return;
 			}
+			// A group-by row is one line: its description (with its summaries), indented by its level.
+			UltraGridGroupByRow groupByRow = row as UltraGridGroupByRow;
+			if (groupByRow != null)
+			{
+				this.worksheet.Rows[this.currentRowIndex].SetCellValue(row.Band.Depth + groupByRow.Level, groupByRow.DescriptionWithSummaries);
+				this.currentRowIndex++;
+				return;
+			}
 			this.ExportHeaderRow(row.ParentCollection);
 			int indent = row.Band.Depth;
 			List<UltraGridColumn> columns = GetColumns(row.Band);

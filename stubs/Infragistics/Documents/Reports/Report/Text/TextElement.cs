@@ -62,24 +62,38 @@ namespace Infragistics.Documents.Reports.Report.Text
 				this.Links.Add(new System.Collections.Generic.KeyValuePair<string, Hyperlink>(text, hyperlink));
 		}
 
+		/// <summary>The parts of the content added with a style of their own: where each starts in the content, its length and the style (the PDF writer writes them in it).</summary>
+		internal System.Collections.Generic.List<System.Tuple<int, int, Style>> Runs = new System.Collections.Generic.List<System.Tuple<int, int, Style>>();
+
 		public void AddContent(string text, Style style)
 		{
+			System.Tuple<int, int, Style> last = this.Runs.Count > 0 ? this.Runs[this.Runs.Count - 1] : null;
+			if (style != null && !string.IsNullOrEmpty(text))
+			{
+				// A text that goes on the run before it in the same style lengthens that run.
+				if (last != null && last.Item3 == style && last.Item1 + last.Item2 == this.content.Length)
+					this.Runs[this.Runs.Count - 1] = System.Tuple.Create(last.Item1, last.Item2 + text.Length, style);
+				else
+					this.Runs.Add(System.Tuple.Create(this.content.Length, text.Length, style));
+			}
 			this.content.Append(text);
 		}
 
 		public void AddContent(string text, Style style, Hyperlink hyperlink)
 		{
-			this.AddContent(text, hyperlink);
+			this.AddContent(text, style);
+			if (hyperlink != null)
+				this.Links.Add(new System.Collections.Generic.KeyValuePair<string, Hyperlink>(text, hyperlink));
 		}
 
 		public void AddContent(char ch, Style style)
 		{
-			this.content.Append(ch);
+			this.AddContent(ch.ToString(), style);
 		}
 
 		public void AddContent(char ch, Style style, Hyperlink hyperlink)
 		{
-			this.content.Append(ch);
+			this.AddContent(ch.ToString(), style, hyperlink);
 		}
 
 		public void AddContent(Infragistics.Documents.Reports.Graphics.Image image, Infragistics.Documents.Reports.Graphics.Size size)

@@ -1,0 +1,185 @@
+// Stand-in for the vendor control library (not its code): the grid's MouseEnterElement and MouseLeaveElement (the rest of the
+// grid is in UltraGrid.cs). As the mouse moves over the grid, the elements it leaves (the deepest first) raise MouseLeaveElement
+// and those it enters (the outermost first) MouseEnterElement; the grid then repaints, so appearances the handlers set show.
+// Also the row and cell colours of appearances, row selectors, auto preview lines, and the layout's background picture.
+using System;
+using System.Collections.Generic;
+using System.Drawing;
+
+namespace Infragistics.Win.UltraWinGrid
+{
+	public partial class UltraGrid
+	{
+		private List<UIElement> elementsUnderMouse = new List<UIElement>();
+
+		/// <summary>Raises the leave and enter events for the change of the elements under the point (none: the mouse left the grid).</summary>
+		private void TrackElementsUnderMouse(Point? point)
+		{
+			List<UIElement> chain = new List<UIElement>();
+			if (point.HasValue)
+			{
+				this.SyncUIElement();
+				for (UIElement element = this.displayLayout.UIElement.ElementFromPoint(point.Value); element != null; element = element.Parent)
+					chain.Insert(0, element);
+			}
+			// The elements are made again on each layout: one stands for the same element when its type and context match.
+			int same = 0;
+			while (same < chain.Count && same < this.elementsUnderMouse.Count && chain[same].GetType() == this.elementsUnderMouse[same].GetType()
+				&& chain[same].PrimaryContext == this.elementsUnderMouse[same].PrimaryContext)
+				same++;
+			if (same == chain.Count && same == this.elementsUnderMouse.Count)
+			{
+				this.elementsUnderMouse = chain;
+				return;
+			}
+			List<UIElement> left = this.elementsUnderMouse;
+			this.elementsUnderMouse = chain;
+			for (int i = left.Count - 1; i >= same; i--)
+				if (this.MouseLeaveElement != null)
+					this.MouseLeaveElement(this, new UIElementEventArgs(left[i]));
+			for (int i = same; i < chain.Count; i++)
+				if (this.MouseEnterElement != null)
+					this.MouseEnterElement(this, new UIElementEventArgs(chain[i]));
+			this.Invalidate();
+		}
+
+		/// <summary>The colour a row's appearance sets, else its band's or the layout's alternate row appearance on every second row (Empty: none).</summary>
+		private Color RowColor(UltraGridRow row, bool back)
+		{
+			Color color = back ? row.Appearance.BackColor : row.Appearance.ForeColor;
+			if (color.IsEmpty && row.Index % 2 == 1)
+				foreach (UltraGridOverride settings in new[] { row.Band.Override, this.displayLayout.Override })
+					if (color.IsEmpty && settings != null)
+						color = back ? settings.RowAlternateAppearance.BackColor : settings.RowAlternateAppearance.ForeColor;
+			return color;
+		}
+
+		/// <summary>The back colour of the cell's appearance, else its column's cell appearance, else its row's (Empty: none).</summary>
+		private Color CellBackColor(UltraGridCell cell)
+		{
+			if (cell.HasAppearance && !cell.Appearance.BackColor.IsEmpty)
+				return cell.Appearance.BackColor;
+			if (cell.Column.HasCellAppearance && !cell.Column.CellAppearance.BackColor.IsEmpty)
+				return cell.Column.CellAppearance.BackColor;
+			return this.RowColor(cell.Row, true);
+		}
+
+		/// <summary>The layout appearance's background picture behind the rows (stretched over the grid, else tiled).</summary>
+		private void DrawImageBackground(Graphics graphics)
+		{
+			Image image = this.displayLayout.Appearance.ImageBackground;
+			if (image == null)
+				return;
+			if (this.displayLayout.Appearance.ImageBackgroundStyle == ImageBackgroundStyle.Stretched)
+				graphics.DrawImage(image, this.ClientRectangle);
+			else
+				using (TextureBrush brush = new TextureBrush(image))
+					graphics.FillRectangle(brush, this.ClientRectangle);
+		}
+
+		/// <summary>The width of the band's row selectors: shown where the band's, else the layout's RowSelectors is True.</summary>
+		private int RowSelectorWidth(UltraGridBand band)
+		{
+			DefaultableBoolean show = band.Override.RowSelectors != DefaultableBoolean.Default ? band.Override.RowSelectors : this.displayLayout.Override.RowSelectors;
+			return show == DefaultableBoolean.True ? BandIndent : 0;
+		}
+
+		/// <summary>A row's selector left of its cells, in its selector appearance's back colour, marked where the row is active.</summary>
+		private void DrawRowSelector(Graphics graphics, UltraGridRow row, int x, int y)
+		{
+			int width = this.RowSelectorWidth(row.Band);
+			if (width == 0)
+				return;
+			Rectangle box = new Rectangle(x, y, width, this.LineHeight);
+			using (Brush back = new SolidBrush(row.RowSelectorAppearance.BackColor.IsEmpty ? SystemColors.Control : row.RowSelectorAppearance.BackColor))
+				graphics.FillRectangle(back, box);
+			graphics.DrawRectangle(SystemPens.ControlDark, box.X, box.Y, box.Width - 1, box.Height - 1);
+			if (row == this.ActiveRow)
+			{
+				int middle = box.Y + box.Height / 2;
+				graphics.FillPolygon(SystemBrushes.ControlText, new[] { new Point(box.X + 5, middle - 4), new Point(box.X + 5, middle + 4), new Point(box.X + 9, middle) });
+			}
+		}
+
+		/// <summary>The line under a row of a band whose AutoPreviewEnabled is on: the text of the band's AutoPreviewField cell.</summary>
+		private sealed class AutoPreviewLine
+		{
+			public AutoPreviewLine(UltraGridRow row)
+			{
+				this.Row = row;
+			}
+
+			public UltraGridRow Row { get; private set; }
+		}
+
+		/// <summary>Adds the row's preview line where its band shows previews.</summary>
+		private static void AddAutoPreviewLine(UltraGridRow row, List<object> lines)
+		{
+			if (row.Band.AutoPreviewEnabled)
+				lines.Add(new AutoPreviewLine(row));
+		}
+
+		/// <summary>Draws a preview line (false for any other line): the preview text under the row's cells, in the row's, else the layout's preview appearance.</summary>
+		private bool DrawAutoPreviewLine(Graphics graphics, object line, int y, System.Windows.Forms.TextFormatFlags flags)
+		{
+			AutoPreviewLine preview = line as AutoPreviewLine;
+			if (preview == null)
+				return false;
+			UltraGridRow row = preview.Row;
+			string field = row.Band.AutoPreviewField;
+			string text = !string.IsNullOrEmpty(field) && row.Band.Columns.Exists(field) ? row.Cells[field].Text : string.Empty;
+			int left = this.RowIndent(row.Band) + this.RowSelectorWidth(row.Band);
+			Rectangle bounds = new Rectangle(left, y, Math.Max(0, this.ClientSize.Width - left), this.LineHeight);
+			Appearance own = row.PreviewAppearance, layout = this.displayLayout.Override.RowPreviewAppearance;
+			Color back = !own.BackColor.IsEmpty ? own.BackColor : layout != null ? layout.BackColor : Color.Empty;
+			Color fore = !own.ForeColor.IsEmpty ? own.ForeColor : layout != null && !layout.ForeColor.IsEmpty ? layout.ForeColor : this.ForeColor;
+			if (!back.IsEmpty)
+				using (Brush brush = new SolidBrush(back))
+					graphics.FillRectangle(brush, bounds);
+			System.Windows.Forms.TextRenderer.DrawText(graphics, text, this.Font, Rectangle.Inflate(bounds, -3 - BandIndent, 0), fore, flags);
+			return true;
+		}
+
+		/// <summary>Adds the row selectors' elements (into their rows' elements) and the preview lines' elements (with their text's) of the lines shown to the grid's element.</summary>
+		internal void AddRowPartElements(UIElement gridElement)
+		{
+			List<object> lines = this.GetLines();
+			for (int i = 0; i < lines.Count; i++)
+			{
+				int y = i * this.LineHeight - this.scrollOffset;
+				if (y + this.LineHeight < 0 || y > this.ClientSize.Height)
+					continue;
+				AutoPreviewLine preview = lines[i] as AutoPreviewLine;
+				UltraGridRow row = preview != null ? preview.Row : lines[i] as UltraGridRow;
+				if (row == null || row.IsGroupByRow)
+					continue;
+				int selector = this.RowSelectorWidth(row.Band);
+				if (preview != null)
+				{
+					int left = this.RowIndent(row.Band) + selector;
+					RowAutoPreviewUIElement element = new RowAutoPreviewUIElement(gridElement) { PrimaryContext = row, Rect = new Rectangle(left, y, Math.Max(0, this.ClientSize.Width - left), this.LineHeight) };
+					string field = row.Band.AutoPreviewField;
+					TextUIElement text = new TextUIElement(element, !string.IsNullOrEmpty(field) && row.Band.Columns.Exists(field) ? row.Cells[field].Text : string.Empty);
+					text.Rect = Rectangle.Inflate(element.Rect, -3 - BandIndent, 0);
+					element.ChildElements.Add(text);
+					gridElement.ChildElements.Add(element);
+					continue;
+				}
+				if (selector == 0)
+					continue;
+				foreach (UIElement child in gridElement.ChildElements)
+					if (child is RowUIElement && ((RowUIElement)child).Row == row)
+					{
+						child.ChildElements.Add(new RowSelectorUIElement(child) { PrimaryContext = row, Rect = new Rectangle(this.RowIndent(row.Band), y, selector, this.LineHeight) });
+						break;
+					}
+			}
+		}
+
+		protected override void OnMouseLeave(EventArgs e)
+		{
+			base.OnMouseLeave(e);
+			this.TrackElementsUnderMouse(null);
+		}
+	}
+}
