@@ -97,5 +97,30 @@ namespace InfragisticsSamples002.Tests
             PumpUntil(() => AnimatedImageManager.IsImageAnimationSuspended(logo));
             Assert.Equal(255, layoutAppearance.AlphaLevel);
         }
+        /// <summary>The grid's dark (text) pixels as drawn.</summary>
+        private static int DarkPixels(UltraGrid grid)
+        {
+            using (Bitmap bitmap = new Bitmap(grid.Width, grid.Height))
+            {
+                grid.DrawToBitmap(bitmap, new Rectangle(Point.Empty, grid.Size));
+                int dark = 0;
+                for (int x = 0; x < bitmap.Width; x += 2)
+                    for (int y = 0; y < bitmap.Height; y += 2)
+                        if (bitmap.GetPixel(x, y).GetBrightness() < 0.3f)
+                            dark++;
+                return dark;
+            }
+        }
+
+        [Fact]
+        public void RestartGridAnimation_HidesTheRowsUntilTheyFadeIn()
+        {
+            UltraGrid grid = this.Find<UltraGrid>("ultraGrid1");
+            PumpUntil(() => AnimatedImageManager.IsImageAnimationSuspended(grid.DisplayLayout.Appearance.ImageBackground));
+            int shown = DarkPixels(grid);
+
+            this.Find<Button>("btnGridAnimation").PerformClick();
+            Assert.True(DarkPixels(grid) < shown / 10);
+        }
     }
 }

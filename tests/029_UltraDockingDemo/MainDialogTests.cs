@@ -112,6 +112,30 @@ namespace UltraDockingDemo.Tests
         }
 
         [Fact]
+        public void UnpinnedTabs_SlideTheirPaneOutBesideTheOtherSidesTabs()
+        {
+            this.Field<MenuItem>("menuItemUnpinAll").PerformClick();
+            UnpinnedTabArea left = this.Field<UnpinnedTabArea>("_Form1UnpinnedTabAreaLeft"), top = this.Field<UnpinnedTabArea>("_Form1UnpinnedTabAreaTop");
+            AutoHideControl flyout = this.Field<AutoHideControl>("_Form1AutoHideControl");
+
+            // Server Explorer's tab, then Windows Forms' (the second tab) while the first pane is out.
+            Raise(left, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0));
+            Raise(left, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, 10, 130, 0));
+            Assert.Equal("Windows Forms", this.Manager.FlyoutPane.Text);
+            Assert.Same(flyout, this.Pane("Windows Forms").DockableWindow.Parent);
+            Assert.True(flyout.Visible && this.Pane("Windows Forms").DockableWindow.Visible);
+            Assert.False(this.Pane("Server Explorer").DockableWindow.Visible);
+            Assert.False(flyout.Bounds.IntersectsWith(top.Bounds));
+
+            // The top side's tabs stay free: Task List's tab slides Task List out.
+            Raise(top, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, 130, 10, 0));
+            Assert.Equal("Task List", this.Manager.FlyoutPane.Text);
+            // Its tab again slides it back in.
+            Raise(top, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, 130, 10, 0));
+            Assert.False(flyout.Visible);
+        }
+
+        [Fact]
         public void WindowMenu_HidesShowsUnpinsAndPinsEveryPane()
         {
             this.Field<MenuItem>("menuItemHideAll").PerformClick();
@@ -271,6 +295,9 @@ namespace UltraDockingDemo.Tests
         {
             ListBox mouseEvents = this.Field<ListBox>("listBoxMouseEvents");
             DockableWindow window = this.Pane("Task List").DockableWindow;
+            // What the display's pointer entered while the form was shown is not this test's.
+            Application.DoEvents();
+            mouseEvents.Items.Clear();
             Raise(window, "OnMouseMove", new MouseEventArgs(MouseButtons.None, 0, 30, 8, 0));
             Raise(window, "OnMouseLeave", EventArgs.Empty);
 

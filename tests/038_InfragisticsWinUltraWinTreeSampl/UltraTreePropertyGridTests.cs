@@ -88,6 +88,9 @@ namespace Infragistics.Win.UltraWinTree.Samples.Tests
             Assert.Equal(new[] { "Doors", "Engine", "Name", "Self" }, Texts(this.Tree.Nodes));
             UltraTreeColumnSet columns = this.Tree.ColumnSettings.RootColumnSet;
             Assert.Equal("Roadster", this.Tree.Nodes[2].GetCellValue(columns.Columns["Value"]));
+            // Each line shows the property's name and its value.
+            var label = (NodeTextUIElement)this.Tree.UIElement.GetDescendant(typeof(NodeTextUIElement));
+            Assert.Equal("Doors   2", label.Text);
             Assert.Equal(new[] { "Kilowatts", "Maker" }, Texts(this.Tree.Nodes[1].Nodes));
             Assert.Equal(90, this.Tree.Nodes[1].Nodes[0].GetCellValue(columns.Columns["Value"]));
             // The car shown again under Self is not expanded once more (it is an ancestor's value).

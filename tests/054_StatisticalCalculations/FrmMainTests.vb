@@ -60,4 +60,20 @@ Public Class FrmMainTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Load_AutoFitsAllColumnsSoTheStatisticsShow()
+        Dim form As New frmMain()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = Find(Of UltraGrid)(form, "gridData")
+            ' The auto-resized months, the spacer and the five statistics share the grid's width.
+            Dim median = grid.Rows(0).Cells("Median").GetUIElement(Nothing, Nothing).Rect
+            Assert.True(median.Width > 20)
+            Assert.True(median.Right <= grid.ClientSize.Width)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -77,16 +77,62 @@ Public Class Form1Tests
         Assert.True(form.pnlUserDictionary.Visible)
     End Sub
 
+    ' Presses the button with that text of a shown spell check dialog (closes any other form).
+    Private Shared Sub Press(dialog As Form, text As String)
+        If dialog.Text <> "Spelling" Then
+            dialog.Close()
+        ElseIf dialog.Visible Then
+            dialog.Controls.OfType(Of Button)().Single(Function(b) b.Text = text).PerformClick()
+        End If
+    End Sub
+
     <Fact>
-    Public Sub SpellCheckButtons_ReportThatNoErrorsWereFound()
-        Dim pages = {({form.btSpellCheckRtbModally, form.btSpellCheckRtbNonModally}), ({form.btSpellCheckTbModally, form.btSpellCheckTbNonModally}), ({form.btSpellCheckUteModally, form.btSpellCheckUteNonModally})}
-        For page = 0 To 2
-            form.ultraTabControl1.SelectedTab = form.ultraTabControl1.Tabs(page)
-            For Each button In pages(page)
-                Assert.Equal(1, Click(button))
-            Next
-        Next
+    Public Sub ModalCheck_ChangesEachMisspeltWordToTheDictionarysSuggestion_ThenCloses()
+        Assert.Equal(Color.Red, SelectionColorAt(form.rtbSpellChecked, "sentance"))
+        Click(form.btSpellCheckRtbModally, Sub(d) Press(d, "Change"))
+        Assert.StartsWith("This sentence has a ", form.rtbSpellChecked.Text)
+        Assert.Contains(" misspelled words.", form.rtbSpellChecked.Text)
+        Assert.NotEqual(Color.Red, SelectionColorAt(form.rtbSpellChecked, "sentence"))
+    End Sub
+
+    Private Shared Function SelectionColorAt(box As RichTextBox, word As String) As Color
+        box.Select(box.Text.IndexOf(word), word.Length)
+        Return box.SelectionColor
+    End Function
+
+    <Fact>
+    Public Sub TextBoxCheck_AppliesTheAutoCorrections_ThenFindsNoErrors()
+        form.ultraTabControl1.SelectedTab = form.ultraTabControl1.Tabs(1)
+        Dim titles As New List(Of String)
+        Click(form.btSpellCheckTbModally, Sub(d)
+                                              titles.Add(d.Text)
+                                              d.Close()
+                                          End Sub)
+        Assert.Equal("A text box is spell checked as you type: writing more here shows it.", form.tbSpellChecked.Text)
+        Assert.DoesNotContain("Spelling", titles)
+    End Sub
+
+    <Fact>
+    Public Sub NonModalCheck_StaysOpenUntilClosed_AndAddsAWordToTheUserDictionary()
+        form.ultraTabControl1.SelectedTab = form.ultraTabControl1.Tabs(2)
+        form.uteSpellChecked.Text = "Teh end."
+        form.btSpellCheckUteNonModally.PerformClick()
+        Assert.True(CBool(Field("isNonModalDialogShowing")))
+        Dim dialog = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Text = "Spelling")
+        Press(dialog, "Add to Dictionary")
         Assert.False(CBool(Field("isNonModalDialogShowing")))
+        Assert.Equal({"Teh"}, form.lbUserDictionary.Items.Cast(Of UltraListViewItem)().Select(Function(i) CStr(i.Value)))
+    End Sub
+
+    <Fact>
+    Public Sub RightClickingAMisspeltWord_OffersTheDictionarysSuggestions()
+        Dim box = form.rtbSpellChecked
+        Dim p = box.GetPositionFromCharIndex(box.Text.IndexOf("sentance") + 2)
+        GetType(Form1).GetMethod("spellCheckedControl_MouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, New Object() {box, New MouseEventArgs(MouseButtons.Right, 1, p.X + 1, p.Y + 2, 0)})
+        Popup()
+        Assert.Equal("sentence", form.spellingContextMenu.MenuItems(0).Text)
+        form.spellingContextMenu.MenuItems(0).PerformClick()
+        Assert.StartsWith("This sentence has", box.Text)
     End Sub
 
     <Fact>

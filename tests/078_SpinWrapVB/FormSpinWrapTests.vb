@@ -96,4 +96,33 @@ Public Class FormSpinWrapTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ExpansionIndicatorClick_ShowsTheLimitEditors()
+        Using form As New FormSpinWrap()
+            form.Show()
+            Dim box = F(Of Infragistics.Win.Misc.UltraExpandableGroupBox)(form, "ultraExpandableGroupBox1")
+            Dim collapsed = box.Height
+            Assert.False(F(Of UltraNumericEditor)(form, "ultraNumericEditorMin").Visible)
+            box.GetType().GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(box, New Object() {New MouseEventArgs(MouseButtons.Left, 1, box.Width - 14, 6, 0)})
+            Assert.True(box.Expanded)
+            Assert.True(box.Height > collapsed)
+            Assert.True(F(Of UltraNumericEditor)(form, "ultraNumericEditorMin").Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CalendarComboSpinUp_AtTheLastDate_WrapsToTheFirst()
+        Using form As New FormSpinWrap()
+            form.Show()
+            Dim combo = form.ultraCalendarCombo1
+            combo.Value = New Date(2050, 8, 14)
+            Dim upArrow = combo.Controls.Cast(Of Control)().Single()
+            Dim press = upArrow.GetType().GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            press.Invoke(upArrow, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 1, 0)})
+            Assert.Equal(New Date(2050, 8, 15), CDate(combo.Value))
+            press.Invoke(upArrow, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 1, 0)})
+            Assert.Equal(New Date(2000, 6, 1), CDate(combo.Value))
+        End Using
+    End Sub
+
 End Class

@@ -80,6 +80,9 @@ Public Class UltraTreePropertyGridTests
         Assert.Equal({"Name", "Engine", "Self"}.OrderBy(Function(s) s), Texts(tree.Nodes).OrderBy(Function(s) s))
         Dim valueColumn = tree.ColumnSettings.RootColumnSet.Columns("Value")
         Assert.Equal("Roadster", tree.Nodes.Cast(Of UltraTreeNode)().Single(Function(n) n.Text = "Name").GetCellValue(valueColumn))
+        ' Each line shows the property's name and its value.
+        Dim label = DirectCast(tree.UIElement.GetDescendant(GetType(NodeTextUIElement)), NodeTextUIElement)
+        Assert.Equal(tree.Nodes(0).Text & "   " & tree.Nodes(0).GetCellValue(valueColumn).ToString(), label.Text)
         Dim engineNode = tree.Nodes.Cast(Of UltraTreeNode)().Single(Function(n) n.Text = "Engine")
         Assert.Equal({"Kilowatts"}, Texts(engineNode.Nodes))
         ' The car shown again under Self is not expanded once more: it is an ancestor's value.

@@ -78,4 +78,23 @@ Public Class Form1Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub PreventTyping_DateCellIsPickedFromADatePicker()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
+            Find(Of UltraCheckEditor)(form, "UltraCheckEditor_PreventTyping").Checked = True
+            Dim cell = grid.Rows(1).Cells("DatePicker")
+            grid.ActiveCell = cell
+            Assert.True(grid.PerformAction(UltraGridAction.EnterEditMode))
+            grid.Controls.OfType(Of DateTimePicker)().Single().Value = New Date(2021, 2, 3)
+            grid.PerformAction(UltraGridAction.ExitEditMode)
+            Assert.Equal(New Date(2021, 2, 3), cell.Value)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -73,4 +73,24 @@ Public Class Form1Tests
             End Sub)
     End Sub
 
+    Private Shared Sub Press(editor As Control, key As Keys)
+        editor.GetType().GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(editor, New Object() {New KeyEventArgs(key)})
+    End Sub
+
+    <Fact>
+    Public Sub UpKey_SpinsCurrencyByTheChosenStep_AndTheMaskedDatePastItsMaximumWraps()
+        Run(Sub(form)
+                Member(Of UltraComboEditor)(form, "cboIncrementUltraCurrencyEditor").Value = 0.5
+                Dim currency = Member(Of UltraCurrencyEditor)(form, "ultraCurrencyEditor1")
+                Press(currency, Keys.Up)
+                Press(currency, Keys.Up)
+                Assert.Equal(1D, currency.Value)
+                Dim masked = Member(Of UltraMaskedEdit)(form, "ultraMaskedEdit1")
+                Press(masked, Keys.Up)
+                Assert.Equal(New Date(1990, 6, 1), masked.Value)
+                Press(masked, Keys.Down)
+                Assert.Equal(New Date(2010, 8, 15), masked.Value)
+            End Sub)
+    End Sub
+
 End Class

@@ -44,6 +44,14 @@ Public Class NotesDataBindingTests
         Return week.ActiveOwner
     End Function
 
+    ' The note listed first in today's cell of the week view, read through the view's hit test.
+    Private Shared Function NoteShownToday(week As UltraWeekView) As Note
+        For x = 5 To week.ClientSize.Width Step 20
+            If week.GetDayFromPoint(x, 30).Date = DateTime.Today Then Return week.GetNoteFromPoint(x, 40)
+        Next
+        Return Nothing
+    End Function
+
     <Fact>
     Public Sub Load_BindsOwnersAndNotesToTheEmployees_AndShowsTheFirstOwner()
         Run(Sub(form, calendar, grid)
@@ -84,12 +92,13 @@ Public Class NotesDataBindingTests
     End Sub
 
     <Fact>
-    Public Sub ClickingACell_ShowsThatRowsOwnerInTheViews()
+    Public Sub ClickingACell_ShowsThatRowsOwnerAndOnlyItsNoteInTheViews()
         Run(Sub(form, calendar, grid)
                 Dim row = grid.Rows.Cast(Of UltraGridRow)().First(Function(r) r.Cells("LastName").Text = "Buchanan")
                 Dim click = DirectCast(GetType(UltraGrid).GetField("ClickCell", Flags).GetValue(grid), [Delegate])
                 click.DynamicInvoke(grid, New ClickCellEventArgs(row.Cells("Notes")))
                 Assert.Equal("Buchanan", ActiveOwner(form).Key)
+                Assert.Equal("Buchanan", NoteShownToday(Member(Of UltraWeekView)(form, "WeekView1")).Owner.Key)
             End Sub)
     End Sub
 

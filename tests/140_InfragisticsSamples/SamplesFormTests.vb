@@ -45,10 +45,13 @@ Public Class SamplesFormTests
     End Sub
 
     <Fact>
-    Public Sub Slider_ZoomsTheActivePanel_AndShowsThePercent()
+    Public Sub Slider_ZoomsTheActivePanelsGrid_AndShowsThePercent()
         Run(Sub(form)
                 Member(Of UltraTrackBar)(form, "utbZoomFactor").Value = 150
                 Assert.Equal(1.5F, Panel(form, "uzpGrid").ZoomFactor)
+                Dim uzp = Member(Of UltraZoomPanel)(form, "uzpGrid")
+                Assert.Equal(uzp.Font.Size * 1.5, Member(Of Control)(form, "ugdMyGrid").Font.Size, 2)
+                Assert.Equal(CInt(uzp.ClientSize.Width * 1.5), uzp.ClientArea.Width)
                 Assert.Equal(String.Format("Zoom: {0:P0}", 1.5F), Member(Of UltraLabel)(form, "ulbZoomFactor").Text)
                 Assert.Equal(1.0F, Panel(form, "uzpTree").ZoomFactor)
             End Sub)

@@ -30,6 +30,14 @@ Public Class FrmMainTests
         End Try
     End Sub
 
+    ' The note listed first in today's cell of the week view, read through the view's hit test.
+    Private Shared Function NoteShownToday(week As UltraWeekView) As Note
+        For x = 5 To week.ClientSize.Width Step 20
+            If week.GetDayFromPoint(x, 30).Date = DateTime.Today Then Return week.GetNoteFromPoint(x, 40)
+        Next
+        Return Nothing
+    End Function
+
     <Fact>
     Public Sub Load_BindsOwnersAndNotes_ShowsTheWeekViewAndTheFirstOwner()
         Run(Sub(form)
@@ -88,6 +96,7 @@ Public Class FrmMainTests
                 Assert.False(calendar.Owners("Davolio").Visible)
                 Assert.Same(fuller, form.ultraWeekView1.ActiveOwner)
                 Assert.Same(fuller, form.ultraMonthViewSingle1.ActiveOwner)
+                Assert.Same(fuller, NoteShownToday(form.ultraWeekView1).Owner)
                 Assert.Equal("Andrew Fuller - " & DateTime.Today.ToLongDateString(), form.lblHeader2.Text)
             End Sub)
     End Sub

@@ -58,6 +58,8 @@ Public Class SamplesFormTests
             form.Show()
             Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
             Find(Of UltraButton)(form, "btnEditColumnHeader").PerformClick()
+            ' The edit box lies over the header it edits: third in its group, under the group's header.
+            Assert.True(HeaderEditBox(grid).Left > 0 AndAlso HeaderEditBox(grid).Top > 0)
             HeaderEditBox(grid).Text = "Units"
             Find(Of UltraButton)(form, "btnEditBandHeader").PerformClick()
             Assert.Equal("Units", grid.DisplayLayout.Bands(0).Columns("SoldTotalUnits").Header.Caption)

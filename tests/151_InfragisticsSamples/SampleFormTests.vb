@@ -50,6 +50,52 @@ Public Class SampleFormTests
             End Sub)
     End Sub
 
+    ' Presses and lets go the left button on a tile at a point of the tile, as a click there does.
+    Private Shared Sub Press(tile As UltraTile, at As Drawing.Point, Optional release As Drawing.Point? = Nothing)
+        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
+        GetType(Control).GetMethod("OnMouseDown", flags).Invoke(tile, {New MouseEventArgs(MouseButtons.Left, 1, at.X, at.Y, 0)})
+        Dim up = If(release, at)
+        GetType(Control).GetMethod("OnMouseUp", flags).Invoke(tile, {New MouseEventArgs(MouseButtons.Left, 1, up.X, up.Y, 0)})
+    End Sub
+
+    <Fact>
+    Public Sub Load_LaysTheLargeTilesOutInTheMainArea_AndTheOthersSmallAtItsRight()
+        Run(Sub(form, panel)
+                Dim large = Field(Of UltraTile)(form, "TileCalculator")
+                Dim small = Field(Of UltraTile)(form, "TileExplorerBar")
+                Assert.True(large.Width > small.Width)
+                Assert.True(small.Left >= Field(Of UltraTile)(form, "TileGrid").Right)
+                Dim calculator = Field(Of Control)(form, "ultraCalculator1")
+                Assert.True(calculator.Parent.Width > 0 AndAlso calculator.Parent.Left = small.Left)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StateButton_TurnsALargeTileNormal_AndBackLarge()
+        Run(Sub(form, panel)
+                Dim tile = Field(Of UltraTile)(form, "TileCalculator")
+                Dim small = Field(Of UltraTile)(form, "TileExplorerBar")
+                Press(tile, New Drawing.Point(tile.Width - 10, 10))
+                Assert.Equal(TileState.Normal, tile.State)
+                Assert.Equal(small.Left, tile.Left)
+                Press(tile, New Drawing.Point(tile.Width - 10, 10))
+                Assert.Equal(TileState.Large, tile.State)
+                Assert.True(tile.Left < small.Left)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DraggingAHeaderOntoAnotherTile_SwapsTheirPlaces()
+        Run(Sub(form, panel)
+                Dim tile = Field(Of UltraTile)(form, "TileCalculator")
+                Dim other = Field(Of UltraTile)(form, "TileGrid")
+                Dim before = other.Location
+                Press(tile, New Drawing.Point(20, 10), New Drawing.Point(other.Left - tile.Left + 20, other.Top - tile.Top + 50))
+                Assert.Equal(before, tile.Location)
+                Assert.Same(other, panel.Tiles(0))
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub TileHeaderCombo_OffersTheHeaderPositions_AndSetsTheChosenOne()
         Run(Sub(form, panel)
@@ -58,6 +104,9 @@ Public Class SampleFormTests
                 Assert.Equal(CType(0, TileHeaderPosition), panel.TileSettings.HeaderPosition)
                 combo.SelectedIndex = 2
                 Assert.Equal(CType(2, TileHeaderPosition), panel.TileSettings.HeaderPosition)
+                ' The header moves under the tile: the grid fills the tile above it.
+                Dim grid = Field(Of UltraGrid)(form, "ultraGrid1")
+                Assert.Equal(grid.Parent.ClientSize.Height - 20, grid.Bottom)
             End Sub)
     End Sub
 
@@ -89,6 +138,11 @@ Public Class SampleFormTests
                 Assert.Equal(DefaultableBoolean.Default, panel.TileSettings.ShowCloseButton)
                 check.Checked = True
                 Assert.Equal(DefaultableBoolean.True, panel.TileSettings.ShowCloseButton)
+                Dim tile = Field(Of UltraTile)(form, "TileGrid")
+                Press(tile, New Drawing.Point(tile.Width - 10, 10))
+                Assert.False(tile.Visible)
+                ' The two large tiles left now share the main area side by side.
+                Assert.Equal(Field(Of UltraTile)(form, "TileCalculator").Top, Field(Of UltraTile)(form, "TileDayView").Top)
                 check.Checked = False
                 Assert.Equal(DefaultableBoolean.False, panel.TileSettings.ShowCloseButton)
             End Sub)

@@ -40,4 +40,22 @@ Public Class SampleFormTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub FreeFormViewOption_RedrawsTheTree_ShowingTheFieldsOfEachNode()
+        Dim form As New SampleForm()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim tree = Find(Of UltraTree)(form, "ultraTree1")
+            Dim redrawn = False
+            AddHandler tree.Invalidated, Sub(s, e) redrawn = True
+            Find(Of UltraOptionSet)(form, "osViewStyle").CheckedIndex = 3
+            Assert.True(redrawn)
+            Dim label = DirectCast(tree.UIElement.GetDescendant(GetType(NodeTextUIElement)), NodeTextUIElement)
+            Assert.Equal("Name: Fiction", label.Text)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

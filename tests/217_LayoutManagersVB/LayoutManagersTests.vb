@@ -59,4 +59,37 @@ Public Class LayoutManagersTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub VerticalFlow_PlacesTheButtonsDownInColumns_AndInOneWithoutWrap()
+        Dim dialog As New FlowLayoutVerticalDialog()
+        Try
+            dialog.Show()
+            Application.DoEvents()
+            Assert.Equal(dialog.ultraButton1.Left, dialog.ultraButton2.Left)
+            Assert.True(dialog.ultraButton2.Top > dialog.ultraButton1.Bottom)
+            Assert.True(dialog.ultraButton21.Left > dialog.ultraButton1.Right)
+            dialog.chkWrapItems.Checked = False
+            Assert.Equal(dialog.ultraButton1.Left, dialog.ultraButton21.Left)
+        Finally
+            dialog.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GridBagAnchor_PutsEachButtonWhereItsAnchorPoints()
+        Dim dialog As New GridBagLayoutAnchorDialog()
+        Try
+            dialog.Show()
+            Application.DoEvents()
+            Dim area = dialog.panel1.DisplayRectangle
+            Assert.Equal(area.Left + 5, dialog.button1.Left)
+            Assert.Equal(area.Top + 5, dialog.button1.Top)
+            Assert.Equal(area.Right - 5, dialog.button5.Right)
+            Assert.Equal(area.Bottom - 5, dialog.button5.Bottom)
+            Assert.Equal(area.Left + area.Width \ 2, dialog.button9.Left + dialog.button9.Width \ 2, 1.0)
+        Finally
+            dialog.Close()
+        End Try
+    End Sub
+
 End Class

@@ -76,4 +76,21 @@ Public Class Form1Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Cells_ShowCheckBoxesItemLetters_AndThePickedBackColor()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = Find(Of DataGridView)(form, "dataGridView1")
+            Assert.IsType(Of DataGridViewCheckBoxCell)(grid.Rows(0).Cells("UltraCheckEditorColumn"))
+            Dim combo = grid.Rows(0).Cells("UltraComboEditorColumn")
+            Assert.Equal(ChrW(AscW("A"c) + CInt(combo.Value)).ToString(), combo.FormattedValue)
+            Find(Of UltraColorPicker)(form, "ucpBackColor").Color = Color.Yellow
+            Assert.Equal(Color.Yellow, grid.Rows(0).Cells("UltraTextEditorColumn").InheritedStyle.BackColor)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

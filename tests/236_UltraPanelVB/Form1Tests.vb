@@ -58,4 +58,25 @@ Public Class Form1Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Panel_ScrollsItsContent_AndIsFilledWithTheGradientTowardBackColor2()
+        Dim form As New Form1()
+        Try
+            Dim panel = Find(Of UltraPanel)(form, "ultraPanel1")
+            form.Show()
+            Application.DoEvents()
+            Assert.True(panel.ClientArea.HorizontalScroll.Visible)
+            Find(Of UltraCheckEditor)(form, "chkAutoScroll").Checked = False
+            Assert.False(panel.ClientArea.AutoScroll)
+            Find(Of UltraColorPicker)(form, "ucpBackColor2").Color = Color.Red
+            Using bmp As New Bitmap(panel.ClientArea.Width, panel.ClientArea.Height)
+                panel.ClientArea.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
+                Dim bottom = bmp.GetPixel(bmp.Width - 5, bmp.Height - 3)
+                Assert.True(bottom.R > 200 AndAlso bottom.G < 60, bottom.ToString())
+            End Using
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -41,6 +41,11 @@ Public Class Form1Tests
             Assert.Equal({22, 22}, {gridLook.HorizontalScrollBarHeight, treeLook.HorizontalScrollBarHeight})
             Assert.Equal("25", Find(Of UltraLabel)(form, "lblWidth").Text)
             Assert.Equal("22", Find(Of UltraLabel)(form, "lblHeight").Text)
+            Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
+            grid.Refresh()
+            Assert.Equal(25, grid.Controls.OfType(Of VScrollBar)().Single().Width)
+            Assert.Equal(22, grid.Controls.OfType(Of HScrollBar)().Single().Height)
+            Assert.Equal(25, Find(Of UltraTree)(form, "ultraTree1").UIElement.GetDescendant(GetType(VerticalScrollbarUIElement)).Rect.Width)
         Finally
             form.Close()
         End Try

@@ -88,9 +88,11 @@ Public Class SampleFormTests
             Dim masked = Find(Of UltraMaskedEdit)(form, "ultraMaskedEdit")
             Dim before = currency.SpinButtonDisplayStyle
             Dim maskedBefore = masked.SpinButtonDisplayStyle
+            Dim numeric = Find(Of UltraNumericEditor)(form, "ultraNumericEditor")
+            Dim numericBefore = numeric.SpinButtonDisplayStyle
             Find(Of UltraCheckEditor)(form, "chkAddSpinButton").Checked = True
             Assert.Equal(If(before = ButtonDisplayStyle.Always, ButtonDisplayStyle.Never, ButtonDisplayStyle.Always), currency.SpinButtonDisplayStyle)
-            Assert.Equal(currency.SpinButtonDisplayStyle, Find(Of UltraNumericEditor)(form, "ultraNumericEditor").SpinButtonDisplayStyle)
+            Assert.Equal(If(numericBefore = ButtonDisplayStyle.Always, ButtonDisplayStyle.Never, ButtonDisplayStyle.Always), numeric.SpinButtonDisplayStyle)
             Assert.Equal(If(maskedBefore = SpinButtonDisplayStyle.None, SpinButtonDisplayStyle.OnRight, SpinButtonDisplayStyle.None), masked.SpinButtonDisplayStyle)
             Find(Of UltraCheckEditor)(form, "chkAddSpinButton").Checked = False
             Assert.Equal(before, currency.SpinButtonDisplayStyle)

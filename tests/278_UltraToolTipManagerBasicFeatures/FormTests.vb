@@ -102,6 +102,23 @@ Public Class FormTests
     End Sub
 
     <Fact>
+    Public Sub ClickedLabelsTooltip_ShowsInThePickedColours_AsABalloonWithItsIcon()
+        Run(Sub(form, manager)
+                form.ucpBackColor.Color = Color.Yellow
+                form.ucpForeColor.Color = Color.Navy
+                form.cboDisplayStyle.Value = ToolTipDisplayStyle.BalloonTip
+                form.cboImage.Value = ToolTipImage.Warning
+                Raise(form.lblToolTip2, "OnClick", EventArgs.Empty)
+                Dim popup = DirectCast(GetType(UltraToolTipManager).GetField("popup", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(manager), System.Windows.Forms.ToolTip)
+                Assert.True(manager.IsToolTipVisible())
+                Assert.Equal(Color.Yellow, popup.BackColor)
+                Assert.Equal(Color.Navy, popup.ForeColor)
+                Assert.True(popup.IsBalloon)
+                Assert.Equal(ToolTipIcon.Warning, popup.ToolTipIcon)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub GradientAndHatch_SetTheAppearance()
         Run(Sub(form, manager)
                 form.cboGradientStyle.Value = GradientStyle.Vertical

@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports Infragistics.Samples
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinGrid
@@ -47,6 +48,24 @@ Public Class SamplesFormTests
                 Dim band = grid.DisplayLayout.Bands(0)
                 Assert.False(band.Columns("SoldTotalUnits").HiddenWhenParentGroupCollapsed)
                 Assert.Null(band.Columns("SalesDate").RowLayoutColumnInfo.ParentGroup)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClickingAGroupHeader_CollapsesItsColumnsButTheTotal_AndASecondClickExpands()
+        Run(Sub(form, grid)
+                Dim band = grid.DisplayLayout.Bands(0)
+                Dim header = band.Columns("SoldUsedUnits").Header.GetUIElement().Rect
+                Dim press = GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic)
+                Dim click = New Object() {New MouseEventArgs(MouseButtons.Left, 1, header.X + 30, header.Y - 5, 0)}
+                press.Invoke(grid, click)
+                grid.Refresh()
+                Assert.Null(band.Columns("SoldUsedUnits").Header.GetUIElement())
+                Assert.Null(band.Columns("SoldNewUnits").Header.GetUIElement())
+                Assert.NotNull(band.Columns("SoldTotalUnits").Header.GetUIElement())
+                press.Invoke(grid, click)
+                grid.Refresh()
+                Assert.NotNull(band.Columns("SoldUsedUnits").Header.GetUIElement())
             End Sub)
     End Sub
 

@@ -1,3 +1,4 @@
+using System.Drawing;
 using System;
 using System.Linq;
 using System.Reflection;
@@ -38,6 +39,23 @@ namespace MyFinances.Tests
             {
                 form.Close();
             }
+        }
+
+        [Fact]
+        public void DoubleClickingATransaction_ShowsItsEditTemplate()
+        {
+            Run(view =>
+            {
+                UltraGrid grid = Field<UltraGrid>(view, "transactionsGrid");
+                Rectangle cell = grid.Rows[1].Cells["Category"].GetUIElement(null, null).Rect;
+                typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(grid, new object[] { new MouseEventArgs(MouseButtons.Left, 1, cell.X + 5, cell.Y + 5, 0) });
+                Control editor = grid.Controls.OfType<TextBox>().Single();
+                typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(editor, new object[] { new MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0) });
+                Application.DoEvents();
+                UltraGridRowEditTemplate template = Field<UltraGridRowEditTemplate>(view, "ultraGridRowEditTemplate");
+                Assert.True(template.Visible);
+                Assert.Same(grid.Rows[1], template.Row);
+            });
         }
 
         [Fact]

@@ -533,6 +533,19 @@ Public Class FormsATests
             Assert.Equal("(Blanks)", grid.DisplayLayout.Bands(0).ColumnFilters(0).FilterConditions(0).CompareValue)
             combo.SelectedIndex = 0
             Assert.Null(grid.DataSource)
+            ' The grid draws the message in its appearance's colour.
+            Dim fore As Color = grid.DisplayLayout.NoDataSourceMessageAppearance.ForeColor
+            Using picture As New Bitmap(grid.Width, grid.Height)
+                grid.DrawToBitmap(picture, New Rectangle(0, 0, grid.Width, grid.Height))
+                Dim drawn As Boolean = False
+                For x As Integer = 0 To picture.Width - 1 Step 2
+                    For y As Integer = 0 To picture.Height - 1 Step 2
+                        Dim p As Color = picture.GetPixel(x, y)
+                        If Math.Abs(CInt(p.R) - fore.R) + Math.Abs(CInt(p.G) - fore.G) + Math.Abs(CInt(p.B) - fore.B) < 60 Then drawn = True
+                    Next
+                Next
+                Assert.True(drawn)
+            End Using
         Finally
             explorer.Dispose()
         End Try
@@ -696,6 +709,11 @@ Public Class FormsATests
             Dim departureCity As Infragistics.Win.UltraWinEditors.UltraOptionSet = Field(Of Infragistics.Win.UltraWinEditors.UltraOptionSet)(form, "optDepartureCity")
             departureCity.Value = True
             Assert.Equal(Infragistics.Win.DefaultableBoolean.True, columns("Departure_City").Header.FixOnRight)
+            ' The columns fixed on the right (Comments is by default) stand at the grid's right edge, in order.
+            grid.Refresh()
+            Dim comments As Rectangle = columns("Comments").Header.GetUIElement().Rect
+            Assert.Equal(grid.ClientSize.Width, comments.Right)
+            Assert.Equal(comments.X, columns("Departure_City").Header.GetUIElement().Rect.Right)
             departureCity.Value = False
             Assert.Equal(Infragistics.Win.DefaultableBoolean.False, columns("Departure_City").Header.FixOnRight)
             Field(Of Infragistics.Win.UltraWinEditors.UltraOptionSet)(form, "optComments").Value = True
@@ -933,6 +951,24 @@ Public Class FormsATests
         End Try
     End Sub
 
+    ' frmColumnStyles: the columns keep their caption widths and scroll sideways; picking a style scrolls its column into view.
+    <Fact>
+    Public Sub ColumnStyles_PickingAStyleScrollsItsColumnIntoView()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmColumnStyles = OpenSample(Of frmColumnStyles)(explorer, "ColumnStyles")
+            Dim grid As UltraGrid = form.UltraGrid1
+            grid.Refresh()
+            Assert.True(grid.Controls.OfType(Of HScrollBar)().Single().Visible)
+            form.cboColumnStyle.SelectedIndex = form.cboColumnStyle.Items.Count - 1
+            Assert.True(grid.ActiveColScrollRegion.Left > 0)
+            form.cboColumnStyle.SelectedIndex = 0
+            Assert.Equal(0, grid.ActiveColScrollRegion.Left)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
     ' frmColumnStyles: auto edit, the button display combo and auto fit go to the grid's columns and layout.
     <Fact>
     Public Sub ColumnStyles_AutoEditButtonsAndAutoFit()
@@ -1034,6 +1070,24 @@ Public Class FormsATests
                 form.ultraTabControl_Main.SelectedTab = tab
             End If
         Next
+    End Sub
+
+    ' frm51MiscFeatures: the ten tabs stand in five rows of two (TabsPerRow); a click on each caption opens its page below the rows.
+    <Fact>
+    Public Sub MiscFeatures51_EachTabIsReachedByItsCaption()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frm51MiscFeatures = OpenSample(Of frm51MiscFeatures)(explorer, "MiscFeatures51")
+            Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = form.ultraTabControl_Main
+            For i As Integer = tabs.Tabs.Count - 1 To 0 Step -1
+                GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tabs, New Object() {New MouseEventArgs(MouseButtons.Left, 1, (i Mod 2) * tabs.Width \ 2 + 10, (i \ 2) * 22 + 10, 0)})
+                Assert.Same(tabs.Tabs(i), tabs.SelectedTab)
+                Assert.NotEqual("", tabs.Tabs(i).Text)
+                Assert.True(tabs.Tabs(i).TabPage.Visible AndAlso tabs.Tabs(i).TabPage.Top > 5 * 22)
+            Next
+        Finally
+            explorer.Dispose()
+        End Try
     End Sub
 
     ' frm51MiscFeatures: combo buttons: the spin buttons step through the states, the editor button clears, the drop-down button toggles, the check button colours.

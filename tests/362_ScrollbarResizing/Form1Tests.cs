@@ -61,6 +61,11 @@ namespace ScrollbarResizing.Tests
                 Assert.Equal(new[] { 22, 22 }, new[] { gridLook.HorizontalScrollBarHeight, treeLook.HorizontalScrollBarHeight });
                 Assert.Equal("25", Find<UltraLabel>(form, "lblWidth").Text);
                 Assert.Equal("22", Find<UltraLabel>(form, "lblHeight").Text);
+                UltraGrid grid = Find<UltraGrid>(form, "ultraGrid1");
+                grid.Refresh();
+                Assert.Equal(25, grid.Controls.OfType<VScrollBar>().Single().Width);
+                Assert.Equal(22, grid.Controls.OfType<HScrollBar>().Single().Height);
+                Assert.Equal(25, Find<UltraTree>(form, "ultraTree1").UIElement.GetDescendant(typeof(VerticalScrollbarUIElement)).Rect.Width);
             });
         }
 

@@ -156,4 +156,24 @@ public class Form1Tests
         }
         finally { form.Close(); }
     }
+
+    [Fact]
+    public void SpinAndTypedText_FollowTheChosenFormat()
+    {
+        var form = Open();
+        try
+        {
+            var editor = Find<UltraTimeSpanEditor>(form, "ultraTimeSpanEditor1");
+            Assert.Equal("1 days", editor.Text);
+            typeof(UltraTimeSpanEditor).GetMethod("OnKeyDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(editor, new object[] { new KeyEventArgs(Keys.Up) });
+            Assert.Equal(TimeSpan.FromDays(2), editor.TimeSpan);
+            Find<UltraComboEditor>(form, "cmbTimeSpanFormat").SelectedIndex = 1;
+            Assert.Equal("48 hours", editor.Text);
+            editor.Text = "90";
+            typeof(UltraTimeSpanEditor).GetMethod("OnLeave", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(editor, new object[] { EventArgs.Empty });
+            Assert.Equal(TimeSpan.FromHours(90), editor.TimeSpan);
+            Assert.Equal("90 hours", editor.Text);
+        }
+        finally { form.Close(); }
+    }
 }

@@ -89,8 +89,16 @@ public class FeatureControlPanelTests : IDisposable
         });
         Assert.Equal(0, Tree.Override.NodeSpacingBefore);
 
-        UsePanel(NewFeatureType.MultilineNodes, panel => Find<CheckBox>(panel, "chkMultiline").CheckState = CheckState.Checked);
+        bool redrawn = false, redrawnWhileOpen = false;
+        Tree.Invalidated += (s, e) => redrawn = true;
+        UsePanel(NewFeatureType.MultilineNodes, panel =>
+        {
+            redrawn = false;
+            Find<CheckBox>(panel, "chkMultiline").CheckState = CheckState.Checked;
+            redrawnWhileOpen = redrawn; // the tree shows every line at once, the panel still open
+        });
         Assert.Equal(DefaultableBoolean.True, Tree.Override.Multiline);
+        Assert.True(redrawnWhileOpen);
     }
 
     [Fact]

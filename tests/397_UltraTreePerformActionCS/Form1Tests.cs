@@ -81,8 +81,11 @@ public class Form1Tests
         {
             var tree = Find<UltraTree>(form, "ultraTree1");
             tree.ActiveNode = tree.Nodes[0];
+            bool redrawn = false;
+            tree.Invalidated += (s, e) => redrawn = true;
             Perform(form, UltraTreeAction.ExpandNode);
             Assert.True(tree.Nodes[0].Expanded);
+            Assert.True(redrawn); // the children show at once
             Assert.Contains("ActiveNodeExpanded", States(form));
             Assert.Contains("FirstNode", States(form));
         }

@@ -57,7 +57,14 @@ namespace Infragistics.Win
 
 		[field: NonSerialized]
 		internal event EventHandler ForeColorChanged;
-		public GradientStyle BackGradientStyle { get; set; }
+		private GradientStyle backGradientStyle;
+
+		public GradientStyle BackGradientStyle
+		{
+			get { return this.backGradientStyle; }
+			set { if (this.backGradientStyle != value) { this.backGradientStyle = value; this.OnChanged(); } }
+		}
+
 		public HAlign TextHAlign { get; set; }
 
 		/// <summary>True when any of the colors is set (the stand-in's test of a non-default appearance).</summary>

@@ -75,6 +75,20 @@ namespace EmbeddableEditors.Tests
         }
 
         [Fact]
+        public void DoNotAllowTyping_DateCellIsEditedWithADatePicker()
+        {
+            this.Find<UltraOptionSet>("optionDimeTimeEditor").CheckedIndex = 1;
+            UltraGridCell cell = this.Grid.Rows[2].Cells["DatePicker"];
+            this.Grid.ActiveCell = cell;
+            Assert.True(this.Grid.PerformAction(UltraGridAction.EnterEditMode));
+
+            DateTimePicker picker = this.Grid.Controls.OfType<DateTimePicker>().Single();
+            picker.Value = new DateTime(2020, 3, 4, 5, 6, 7);
+            this.Grid.PerformAction(UltraGridAction.ExitEditMode);
+            Assert.Equal(new DateTime(2020, 3, 4, 5, 6, 7), cell.Value);
+        }
+
+        [Fact]
         public void InitializeLayout_OnRebinding_ResizesAllColumnsToFit()
         {
             this.Grid.DataSource = this.Grid.DataSource;

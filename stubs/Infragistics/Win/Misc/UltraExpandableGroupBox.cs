@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a group box that can be collapsed to its header (keeps its settings; shown as a plain group box).
+// Stand-in for the vendor control library (not its code): a group box that can be collapsed to its header by its expansion indicator (a +/- or check box at the header's right end) or, when HeaderClickAction asks, by a header click.
 using System;
 using System.ComponentModel;
 using System.Drawing;
@@ -98,13 +98,44 @@ namespace Infragistics.Win.Misc
 			}
 			else
 				this.Height = this.ExpandedSize.Height > 0 ? this.ExpandedSize.Height : Math.Max(this.heightBeforeCollapse, this.HeaderHeight);
+			// A collapsed box's controls can be neither seen nor focused.
+			if (this.Panel != null)
+				this.Panel.Visible = this.expanded;
+			this.Invalidate();
 		}
 
-		/// <summary>A click on the header toggles the box when HeaderClickAction asks for it.</summary>
+		/// <summary>Where the expansion indicator sits: at the right end of the header; empty when ExpansionIndicator is None.</summary>
+		private Rectangle IndicatorBounds
+		{
+			get { return this.ExpansionIndicator == GroupBoxExpansionIndicator.None ? Rectangle.Empty : new Rectangle(this.Width - 20, 0, 13, 13); }
+		}
+
+		/// <summary>Draws the expansion indicator over the header: a check box (checked while expanded) or a box with - (expanded) or +.</summary>
+		protected override void OnPaint(PaintEventArgs e)
+		{
+			base.OnPaint(e);
+			Rectangle r = this.IndicatorBounds;
+			if (r.IsEmpty)
+				return;
+			if (this.ExpansionIndicator == GroupBoxExpansionIndicator.CheckBox)
+			{
+				ControlPaint.DrawCheckBox(e.Graphics, r, this.expanded ? ButtonState.Checked : ButtonState.Normal);
+				return;
+			}
+			using (Brush back = new SolidBrush(this.BackColor))
+				e.Graphics.FillRectangle(back, r);
+			e.Graphics.DrawRectangle(SystemPens.ControlDarkDark, r.X, r.Y, r.Width - 1, r.Height - 1);
+			int mx = r.X + r.Width / 2, my = r.Y + r.Height / 2;
+			e.Graphics.DrawLine(SystemPens.ControlText, r.X + 3, my, r.Right - 4, my);
+			if (!this.expanded)
+				e.Graphics.DrawLine(SystemPens.ControlText, mx, r.Y + 3, mx, r.Bottom - 4);
+		}
+
+		/// <summary>A click on the expansion indicator toggles the box; so does one on the header when HeaderClickAction asks for it.</summary>
 		protected override void OnMouseClick(MouseEventArgs e)
 		{
 			base.OnMouseClick(e);
-			if ((this.HeaderClickAction == GroupBoxHeaderClickAction.ToggleExpansion || this.HeaderClickAction == GroupBoxHeaderClickAction.Toggle) && e.Y < this.HeaderHeight)
+			if (this.IndicatorBounds.Contains(e.Location) || (this.HeaderClickAction == GroupBoxHeaderClickAction.ToggleExpansion || this.HeaderClickAction == GroupBoxHeaderClickAction.Toggle) && e.Y < this.HeaderHeight)
 				this.Expanded = !this.expanded;
 		}
 	}

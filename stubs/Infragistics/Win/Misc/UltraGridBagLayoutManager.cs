@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a grid-bag layout manager for a container's controls (keeps its settings, the constraints and the preferred sizes given to it; it lays nothing out).
+// Stand-in for the vendor control library (not its code): a grid-bag layout manager: it lays out its container's constrained controls, inside its Margins, by the grid-bag panel's rules.
 using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
@@ -24,9 +24,52 @@ namespace Infragistics.Win.Misc
 				container.Add(this);
 		}
 
-		public Control ContainerControl { get; set; }
+		private Control containerControl;
+
+		/// <summary>The container whose controls are laid out, each time it lays out.</summary>
+		public Control ContainerControl
+		{
+			get { return this.containerControl; }
+			set
+			{
+				if (this.containerControl != null)
+					this.containerControl.Layout -= this.OnContainerLayout;
+				this.containerControl = value;
+				if (value != null)
+				{
+					value.Layout += this.OnContainerLayout;
+					value.PerformLayout();
+				}
+			}
+		}
+
 		public bool ExpandToFitHeight { get; set; }
 		public bool ExpandToFitWidth { get; set; }
+
+		/// <summary>The size a control without a set preferred size had when it was first laid out.</summary>
+		private readonly Dictionary<Control, Size> naturalSizes = new Dictionary<Control, Size>();
+
+		private Size PreferredSizeOf(Control control)
+		{
+			return UltraGridBagLayoutPanel.PreferredSizeOf(control, this.preferredSizes, this.naturalSizes);
+		}
+
+		private void OnContainerLayout(object sender, LayoutEventArgs e)
+		{
+			List<Control> items = new List<Control>();
+			foreach (Control control in this.containerControl.Controls)
+				if (control.Visible && this.constraints.ContainsKey(control))
+					items.Add(control);
+			Rectangle area = this.containerControl.DisplayRectangle;
+			area = new Rectangle(area.X + this.margins.Left, area.Y + this.margins.Top, System.Math.Max(0, area.Width - this.margins.Left - this.margins.Right), System.Math.Max(0, area.Height - this.margins.Top - this.margins.Bottom));
+			UltraGridBagLayoutPanel.Arrange(area, items, this.constraints, this.PreferredSizeOf, this.ExpandToFitWidth, this.ExpandToFitHeight);
+		}
+
+		private void Relayout()
+		{
+			if (this.containerControl != null)
+				this.containerControl.PerformLayout();
+		}
 
 		public Insets Margins
 		{
@@ -36,6 +79,7 @@ namespace Infragistics.Win.Misc
 		public void SetGridBagConstraint(Control control, GridBagConstraint constraint)
 		{
 			this.constraints[control] = constraint;
+			this.Relayout();
 		}
 
 		/// <summary>The constraint set for the control, else null.</summary>
@@ -48,6 +92,7 @@ namespace Infragistics.Win.Misc
 		public void SetPreferredSize(Control control, Size size)
 		{
 			this.preferredSizes[control] = size;
+			this.Relayout();
 		}
 
 		public void SetMinimumSize(Control control, Size size)

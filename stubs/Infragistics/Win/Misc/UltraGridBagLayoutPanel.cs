@@ -37,12 +37,18 @@ namespace Infragistics.Win.Misc
 			foreach (Control control in this.Controls)
 				if (control.Visible && this.constraints.ContainsKey(control))
 					items.Add(control);
+			Arrange(this.DisplayRectangle, items, this.constraints, this.PreferredSizeOf, this.ExpandToFitWidth, this.ExpandToFitHeight);
+		}
+
+		/// <summary>Lays the items out in the area by their constraints, as the class summary says (the grid-bag layout manager lays out its container with it too).</summary>
+		internal static void Arrange(Rectangle area, List<Control> items, Dictionary<Control, GridBagConstraint> constraints, System.Func<Control, Size> preferredSizeOf, bool expandToFitWidth, bool expandToFitHeight)
+		{
 			if (items.Count == 0)
 				return;
 			int columns = 0, rows = 0;
 			foreach (Control control in items)
 			{
-				GridBagConstraint c = this.constraints[control];
+				GridBagConstraint c = constraints[control];
 				columns = System.Math.Max(columns, System.Math.Max(0, c.OriginX) + System.Math.Max(1, c.SpanX));
 				rows = System.Math.Max(rows, System.Math.Max(0, c.OriginY) + System.Math.Max(1, c.SpanY));
 			}
@@ -50,8 +56,8 @@ namespace Infragistics.Win.Misc
 			float[] weightsX = new float[columns], weightsY = new float[rows];
 			foreach (Control control in items)
 			{
-				GridBagConstraint c = this.constraints[control];
-				Size size = this.PreferredSizeOf(control);
+				GridBagConstraint c = constraints[control];
+				Size size = preferredSizeOf(control);
 				int x = System.Math.Max(0, c.OriginX), y = System.Math.Max(0, c.OriginY);
 				int spanX = System.Math.Max(1, c.SpanX), spanY = System.Math.Max(1, c.SpanY);
 				for (int i = x; i < x + spanX; i++)
@@ -61,16 +67,15 @@ namespace Infragistics.Win.Misc
 				weightsX[x + spanX - 1] = System.Math.Max(weightsX[x + spanX - 1], c.WeightX);
 				weightsY[y + spanY - 1] = System.Math.Max(weightsY[y + spanY - 1], c.WeightY);
 			}
-			Rectangle area = this.DisplayRectangle;
-			Share(widths, weightsX, area.Width, this.ExpandToFitWidth);
-			Share(heights, weightsY, area.Height, this.ExpandToFitHeight);
+			Share(widths, weightsX, area.Width, expandToFitWidth);
+			Share(heights, weightsY, area.Height, expandToFitHeight);
 			foreach (Control control in items)
 			{
-				GridBagConstraint c = this.constraints[control];
+				GridBagConstraint c = constraints[control];
 				int x = System.Math.Max(0, c.OriginX), y = System.Math.Max(0, c.OriginY);
 				Rectangle cell = new Rectangle(area.X + Sum(widths, 0, x), area.Y + Sum(heights, 0, y), Sum(widths, x, System.Math.Max(1, c.SpanX)), Sum(heights, y, System.Math.Max(1, c.SpanY)));
 				cell = new Rectangle(cell.X + c.Insets.Left, cell.Y + c.Insets.Top, System.Math.Max(0, cell.Width - c.Insets.Left - c.Insets.Right), System.Math.Max(0, cell.Height - c.Insets.Top - c.Insets.Bottom));
-				Size size = this.PreferredSizeOf(control);
+				Size size = preferredSizeOf(control);
 				int width = c.Fill == FillType.Both || c.Fill == FillType.Horizontal ? cell.Width : System.Math.Min(size.Width, cell.Width);
 				int height = c.Fill == FillType.Both || c.Fill == FillType.Vertical ? cell.Height : System.Math.Min(size.Height, cell.Height);
 				string anchor = c.Anchor.ToString();
@@ -82,11 +87,17 @@ namespace Infragistics.Win.Misc
 
 		private Size PreferredSizeOf(Control control)
 		{
+			return PreferredSizeOf(control, this.preferredSizes, this.naturalSizes);
+		}
+
+		/// <summary>A control's set preferred size, else the size it had when first laid out (kept in naturalSizes).</summary>
+		internal static Size PreferredSizeOf(Control control, Dictionary<Control, Size> preferredSizes, Dictionary<Control, Size> naturalSizes)
+		{
 			Size size;
-			if (this.preferredSizes.TryGetValue(control, out size))
+			if (preferredSizes.TryGetValue(control, out size))
 				return size;
-			if (!this.naturalSizes.TryGetValue(control, out size))
-				this.naturalSizes[control] = size = control.Size;
+			if (!naturalSizes.TryGetValue(control, out size))
+				naturalSizes[control] = size = control.Size;
 			return size;
 		}
 

@@ -24,7 +24,60 @@ namespace Infragistics.Win.Misc
         public string StyleSetName { get; set; }
         public Appearance ClientAreaAppearance { get; set; } = new Appearance();
         public Appearance DefaultClientAreaAppearance { get; set; } = new Appearance();
-        public Appearance Appearance { get; set; } = new Appearance();
+        private Appearance appearance;
+
+        /// <summary>The panel's look: its BackColor, BackColor2 and BackGradientStyle fill the client area; a change draws it again.</summary>
+        public Appearance Appearance
+        {
+            get
+            {
+                if (this.appearance == null)
+                    this.Appearance = new Appearance();
+                return this.appearance;
+            }
+            set
+            {
+                this.appearance = value ?? new Appearance();
+                this.appearance.Changed += (sender, e) => this.ClientArea.Invalidate();
+                this.ClientArea.Invalidate();
+            }
+        }
+
+        /// <summary>Fills the client area with the Appearance's back colour (the area's own while unset), blended to BackColor2 in the BackGradientStyle's direction; false while neither back colour is set.</summary>
+        internal bool PaintAppearance(System.Drawing.Graphics g, System.Drawing.Rectangle r)
+        {
+            Appearance a = this.appearance;
+            if (a == null || a.BackColor.IsEmpty && a.BackColor2.IsEmpty || r.Width <= 0 || r.Height <= 0)
+                return false;
+            System.Drawing.Color back = a.BackColor.IsEmpty ? this.ClientArea.BackColor : a.BackColor;
+            string style = a.BackGradientStyle.ToString();
+            if (a.BackColor2.IsEmpty || a.BackGradientStyle == GradientStyle.None)
+            {
+                using (System.Drawing.SolidBrush b = new System.Drawing.SolidBrush(back))
+                    g.FillRectangle(b, r);
+                return true;
+            }
+            System.Drawing.Drawing2D.LinearGradientMode mode = style == "ForwardDiagonal" ? System.Drawing.Drawing2D.LinearGradientMode.ForwardDiagonal
+                : style == "BackwardDiagonal" ? System.Drawing.Drawing2D.LinearGradientMode.BackwardDiagonal
+                : style.StartsWith("Horizontal") || style.Contains("Left") || style.Contains("Right") ? System.Drawing.Drawing2D.LinearGradientMode.Horizontal
+                : System.Drawing.Drawing2D.LinearGradientMode.Vertical;
+            using (System.Drawing.Drawing2D.LinearGradientBrush b = new System.Drawing.Drawing2D.LinearGradientBrush(r, back, a.BackColor2, mode))
+                g.FillRectangle(b, r);
+            return true;
+        }
+
+        /// <summary>Scroll bars show on the client area, which holds the children, when these reach past it.</summary>
+        public override bool AutoScroll
+        {
+            get { return this.ClientArea != null ? this.ClientArea.AutoScroll : base.AutoScroll; }
+            set
+            {
+                if (this.ClientArea != null)
+                    this.ClientArea.AutoScroll = value;
+                else
+                    base.AutoScroll = value;
+            }
+        }
         public new UIElementBorderStyle BorderStyle { get; set; }
         public bool UseAppStyling { get; set; } = true;
         public DefaultableBoolean UseOsThemes { get; set; }

@@ -12,5 +12,13 @@ namespace Infragistics.Win.Misc
             get { return this.BackColor; }
             set { this.BackColor = value; }
         }
+
+        /// <summary>The panel's Appearance, where it sets a back colour, fills the area.</summary>
+        protected override void OnPaintBackground(PaintEventArgs e)
+        {
+            UltraPanel panel = this.Parent as UltraPanel;
+            if (panel == null || !panel.PaintAppearance(e.Graphics, this.ClientRectangle))
+                base.OnPaintBackground(e);
+        }
     }
 }

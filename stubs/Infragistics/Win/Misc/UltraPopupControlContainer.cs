@@ -25,6 +25,8 @@ namespace Infragistics.Win.Misc
 			if (this.PopupControl == null)
 				return;
 			ToolStripDropDown dropDown = new ToolStripDropDown();
+			// A popup control kept hidden on its form shows while it is dropped down.
+			this.PopupControl.Visible = true;
 			dropDown.Items.Add(new ToolStripControlHost(this.PopupControl));
 			dropDown.Show(owner, new Point(0, owner.Height));
 		}

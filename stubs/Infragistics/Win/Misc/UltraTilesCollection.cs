@@ -31,6 +31,18 @@ namespace Infragistics.Win.Misc
 			return this.tiles.Count - 1;
 		}
 
+		/// <summary>Swaps two tiles' places (their order and their normal-mode positions), as a header dragged onto another tile does.</summary>
+		internal void Swap(UltraTile a, UltraTile b)
+		{
+			int i = this.tiles.IndexOf(a), j = this.tiles.IndexOf(b);
+			this.tiles[i] = b;
+			this.tiles[j] = a;
+			System.Drawing.Point position = a.PositionInNormalMode;
+			a.PositionInNormalMode = b.PositionInNormalMode;
+			b.PositionInNormalMode = position;
+			this.panel.PerformLayout();
+		}
+
 		public IEnumerator<UltraTile> GetEnumerator()
 		{
 			return this.tiles.GetEnumerator();

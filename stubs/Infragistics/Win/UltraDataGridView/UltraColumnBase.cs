@@ -24,10 +24,29 @@ namespace Infragistics.Win.UltraDataGridView
 		public bool FlatMode { get; set; }
 		public bool SupportsThemes { get; set; }
 
+		/// <summary>The cells' look: its back and fore colours are the colours of the column's cells (the grid's own while unset).</summary>
 		public Appearance CellAppearance
 		{
-			get { return this.cellAppearance ?? (this.cellAppearance = new Appearance()); }
-			set { this.cellAppearance = value; }
+			get
+			{
+				if (this.cellAppearance == null)
+					this.CellAppearance = new Appearance();
+				return this.cellAppearance;
+			}
+			set
+			{
+				this.cellAppearance = value ?? new Appearance();
+				this.cellAppearance.Changed += (sender, e) => this.ApplyCellAppearance();
+				this.ApplyCellAppearance();
+			}
+		}
+
+		private void ApplyCellAppearance()
+		{
+			this.DefaultCellStyle.BackColor = this.cellAppearance.BackColor;
+			this.DefaultCellStyle.ForeColor = this.cellAppearance.ForeColor;
+			if (this.DataGridView != null)
+				this.DataGridView.InvalidateColumn(this.Index);
 		}
 	}
 }

@@ -444,11 +444,22 @@ namespace Infragistics.Win.UltraWinDock
 				case DockStyle.Top: bounds = new Rectangle(tabArea.Left, tabArea.Bottom, tabArea.Width, height); break;
 				default: bounds = new Rectangle(tabArea.Left, tabArea.Top - height, tabArea.Width, height); break;
 			}
+			// The pane slides out beside the other sides' tabs, leaving them free to click.
+			foreach (UnpinnedTabArea other in this.HostControls<UnpinnedTabArea>().Where(t => t.Owner == this && t != tabArea && t.Visible && t.Bounds.IntersectsWith(bounds)))
+				switch (other.Dock)
+				{
+					case DockStyle.Top: bounds = Rectangle.FromLTRB(bounds.Left, other.Bottom, bounds.Right, bounds.Bottom); break;
+					case DockStyle.Bottom: bounds = Rectangle.FromLTRB(bounds.Left, bounds.Top, bounds.Right, other.Top); break;
+					case DockStyle.Left: bounds = Rectangle.FromLTRB(other.Right, bounds.Top, bounds.Right, bounds.Bottom); break;
+					case DockStyle.Right: bounds = Rectangle.FromLTRB(bounds.Left, bounds.Top, other.Left, bounds.Bottom); break;
+				}
 			autoHide.Dock = DockStyle.None;
 			autoHide.Bounds = Rectangle.Intersect(bounds, new Rectangle(Point.Empty, client));
 			DockableWindow window = pane.DockableWindow;
-			if (window.Parent != autoHide)
-				autoHide.Controls.Add(window);
+			// Put in afresh: under Mono a window hidden and shown again in the same parent stays unmapped (blank).
+			if (window.Parent == autoHide)
+				autoHide.Controls.Remove(window);
+			autoHide.Controls.Add(window);
 			window.Bounds = autoHide.ClientRectangle;
 			window.Visible = true;
 			autoHide.Visible = true;

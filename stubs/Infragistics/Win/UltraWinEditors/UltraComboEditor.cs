@@ -191,6 +191,8 @@ namespace Infragistics.Win.UltraWinEditors
 		/// <summary>The list shown dropped down with check boxes (null while it is closed).</summary>
 		private ContextMenuStrip checkList;
 
+		private bool checkListClosedByClick;
+
 		/// <summary>With check boxes the list drops down under the editor with a check box by each item; a click checks the item
 		/// (TriStateCheck: then makes it indeterminate) or unchecks it, and the list stays open for the next one.</summary>
 		private void ShowCheckList()
@@ -207,8 +209,11 @@ namespace Infragistics.Win.UltraWinEditors
 			});
 			menu.Closed += (sender, args) =>
 			{
-				if (args.CloseReason != ToolStripDropDownCloseReason.ItemClicked)
-					this.checkList = null;
+				if (args.CloseReason == ToolStripDropDownCloseReason.ItemClicked)
+					return;
+				this.checkList = null;
+				// A click on the editor that closed the list leaves it closed.
+				this.checkListClosedByClick = args.CloseReason == ToolStripDropDownCloseReason.AppClicked && this.RectangleToScreen(this.ClientRectangle).Contains(Control.MousePosition);
 			};
 			this.checkList = menu;
 			menu.Show(this, new System.Drawing.Point(0, this.Height));
@@ -438,8 +443,9 @@ namespace Infragistics.Win.UltraWinEditors
 		{
 			this.SyncList();
 			base.OnMouseDown(e);
-			if (this.ShowsCheckBoxes && e.Button == MouseButtons.Left)
+			if (this.ShowsCheckBoxes && e.Button == MouseButtons.Left && !this.checkListClosedByClick)
 				this.ShowCheckList();
+			this.checkListClosedByClick = false;
 		}
 
 		protected override void OnKeyDown(KeyEventArgs e)

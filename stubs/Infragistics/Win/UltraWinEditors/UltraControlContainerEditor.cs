@@ -48,7 +48,6 @@ namespace Infragistics.Win.UltraWinEditors
 			if (bounds.Width <= 0 || bounds.Height <= 0)
 				return;
 			SetValue(this.renderingControl, this.RenderingPropertyName, value, text);
-			this.measuredValue = null;
 			// A control lower than it was designed leaves out its text under Mono: it is drawn at its
 			// designed height and the cell shows its middle (a control over twice the cell's height: its top lines).
 			int height = System.Math.Max(bounds.Height, this.renderingControl.Height);

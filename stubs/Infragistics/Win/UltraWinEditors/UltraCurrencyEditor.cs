@@ -12,10 +12,58 @@ namespace Infragistics.Win.UltraWinEditors
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 		public DefaultableBoolean UseOsThemes { get; set; }
 		public UIElementButtonStyle ButtonStyle { get; set; }
-		public ButtonDisplayStyle SpinButtonDisplayStyle { get; set; }
-		public ButtonAlignment SpinButtonAlignment { get; set; }
+		private ButtonDisplayStyle spinButtonDisplayStyle = ButtonDisplayStyle.Never;
+		private ButtonAlignment spinButtonAlignment = ButtonAlignment.Right;
+
+		/// <summary>Whether the spin buttons show (Always and OnMouseEnter show them, Never not).</summary>
+		public ButtonDisplayStyle SpinButtonDisplayStyle
+		{
+			get { return this.spinButtonDisplayStyle; }
+			set { this.spinButtonDisplayStyle = value; this.ShowSpinButtons(); }
+		}
+
+		/// <summary>The edge the spin buttons show on.</summary>
+		public ButtonAlignment SpinButtonAlignment
+		{
+			get { return this.spinButtonAlignment; }
+			set { this.spinButtonAlignment = value; this.ShowSpinButtons(); }
+		}
+
+		private void ShowSpinButtons()
+		{
+			SpinButtonsStrip.Show(this, this.spinButtonDisplayStyle != ButtonDisplayStyle.Never, this.spinButtonAlignment == ButtonAlignment.Left, this.Spin);
+		}
+
 		public bool SpinWrap { get; set; }
 		public decimal SpinIncrement { get; set; }
+
+		/// <summary>
+		/// One spin step (direction +1 up, -1 down) of SpinIncrement (1 while unset) from the amount shown; past MaxValue it wraps to
+		/// MinValue with SpinWrap, else stops there, and the same below MinValue (limits apply once MinValue is below MaxValue).
+		/// </summary>
+		private void Spin(int direction)
+		{
+			decimal shown;
+			if (decimal.TryParse(this.Text, System.Globalization.NumberStyles.Currency, System.Globalization.CultureInfo.CurrentCulture, out shown))
+				this.value = shown;
+			decimal next = this.value + direction * (this.SpinIncrement != 0m ? this.SpinIncrement : 1m);
+			if (this.MinValue < this.MaxValue && next > this.MaxValue)
+				next = this.SpinWrap ? this.MinValue : this.MaxValue;
+			else if (this.MinValue < this.MaxValue && next < this.MinValue)
+				next = this.SpinWrap ? this.MaxValue : this.MinValue;
+			this.Value = next;
+		}
+
+		/// <summary>The Up and Down keys spin the amount.</summary>
+		protected override void OnKeyDown(KeyEventArgs e)
+		{
+			if (e.KeyCode == Keys.Up || e.KeyCode == Keys.Down)
+			{
+				this.Spin(e.KeyCode == Keys.Up ? 1 : -1);
+				e.Handled = true;
+			}
+			base.OnKeyDown(e);
+		}
 		public string MaskInput { get; set; }
 		public string FormatString { get; set; }
 		public Infragistics.Win.UltraWinMaskedEdit.MaskMode MaskDisplayMode { get; set; }

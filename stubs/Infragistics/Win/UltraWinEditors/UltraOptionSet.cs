@@ -147,6 +147,18 @@ namespace Infragistics.Win.UltraWinEditors
         /// <summary>The bounds of the item's line (from ItemOrigin, ItemSpacingVertical apart).</summary>
         internal Rectangle GetItemBounds(int index)
         {
+            // Items that don't fit top to bottom but have a horizontal spacing stand side by side, each as wide as its glyph and text.
+            if (this.ItemSpacingHorizontal > 0 && this.ItemOrigin.Y + this.items.Count * (this.ItemHeight + this.ItemSpacingVertical) > this.ClientSize.Height)
+            {
+                int left = this.ItemOrigin.X;
+                int width = 0;
+                for (int i = 0; i <= index; i++)
+                {
+                    left += width == 0 ? 0 : width + this.ItemSpacingHorizontal;
+                    width = 21 + this.TextIndentation + TextRenderer.MeasureText(this.items[i].DisplayText ?? System.Convert.ToString(this.items[i].DataValue), this.Font).Width;
+                }
+                return new Rectangle(left, this.ItemOrigin.Y, width, this.ItemHeight);
+            }
             int top = this.ItemOrigin.Y + index * (this.ItemHeight + this.ItemSpacingVertical);
             return new Rectangle(this.ItemOrigin.X, top, System.Math.Max(0, this.ClientSize.Width - this.ItemOrigin.X), this.ItemHeight);
         }

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): copy, cut, paste, delete, undo and redo on the selected cells of a grid (text on the clipboard: tab between cells, a line for each row).
+// Stand-in for the vendor control library (not its code): copy, cut, paste, delete, undo and redo on the selected cells of a grid (text on the clipboard: tab between cells, a line for each row; a paste into a larger selection repeats the copied block to fill it).
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -84,6 +84,19 @@ namespace Infragistics.Win.UltraWinGrid
 			List<UltraGridColumn> columns = start.Row.Band.Columns.Cast<UltraGridColumn>().Where(c => !c.Hidden).OrderBy(c => c.Header.VisiblePosition).ThenBy(c => c.Index).ToList();
 			int firstColumn = columns.IndexOf(start.Column);
 			List<KeyValuePair<UltraGridCell, object>> values = new List<KeyValuePair<UltraGridCell, object>>();
+			string[][] block = text.TrimEnd('\r', '\n').Split(new[] { "\r\n", "\n" }, StringSplitOptions.None).Select(l => l.Split('\t')).ToArray();
+			List<UltraGridRow> selectedRows = cells.Select(c => c.Row).Distinct().ToList();
+			List<UltraGridColumn> selectedColumns = columns.Where(c => cells.Any(s => s.Column == c)).ToList();
+			if (cells.Count > 1 && (selectedRows.Count > block.Length || selectedColumns.Count > block[0].Length))
+			{
+				// A selection larger than the copied block is filled by repeating the block.
+				foreach (UltraGridCell cell in cells)
+				{
+					string[] line = block[selectedRows.IndexOf(cell.Row) % block.Length];
+					values.Add(new KeyValuePair<UltraGridCell, object>(cell, line[selectedColumns.IndexOf(cell.Column) % line.Length]));
+				}
+				return this.Set(values, MultiCellOperation.Paste);
+			}
 			UltraGridRow row = start.Row;
 			foreach (string line in text.TrimEnd('\r', '\n').Split(new[] { "\r\n", "\n" }, StringSplitOptions.None))
 			{

@@ -158,9 +158,18 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		/// <summary>The line above a filter row that shows the operators of its columns whose operator is above the operand.</summary>
-		private sealed class FilterOperatorLine
+		private sealed class FilterOperatorLine : RowsLine
 		{
 			internal FilterOperatorLine(RowsCollection rows)
+				: base(rows)
+			{
+			}
+		}
+
+		/// <summary>A line of the grid that stands for a rows collection: equal to a line of its own kind for the same rows.</summary>
+		private abstract class RowsLine
+		{
+			protected RowsLine(RowsCollection rows)
 			{
 				this.Rows = rows;
 			}
@@ -169,8 +178,8 @@ namespace Infragistics.Win.UltraWinGrid
 
 			public override bool Equals(object obj)
 			{
-				FilterOperatorLine other = obj as FilterOperatorLine;
-				return other != null && other.Rows == this.Rows;
+				RowsLine other = obj as RowsLine;
+				return other != null && other.GetType() == this.GetType() && other.Rows == this.Rows;
 			}
 
 			public override int GetHashCode()

@@ -1,7 +1,7 @@
 // Stand-in for the vendor control library (not its code): the grid's MouseEnterElement and MouseLeaveElement (the rest of the
 // grid is in UltraGrid.cs). As the mouse moves over the grid, the elements it leaves (the deepest first) raise MouseLeaveElement
 // and those it enters (the outermost first) MouseEnterElement; the grid then repaints, so appearances the handlers set show.
-// Also the row and cell colours of appearances, row selectors, auto preview lines, and the layout's background picture.
+// Also the row and cell colours of appearances, row selectors, auto preview lines, row connectors, and the layout's background picture.
 using System;
 using System.Collections.Generic;
 using System.Drawing;
@@ -173,6 +173,32 @@ namespace Infragistics.Win.UltraWinGrid
 						child.ChildElements.Add(new RowSelectorUIElement(child) { PrimaryContext = row, Rect = new Rectangle(this.RowIndent(row.Band), y, selector, this.LineHeight) });
 						break;
 					}
+			}
+		}
+
+		/// <summary>Lines in the layout's row connector style from each shown parent row down to its shown child rows.</summary>
+		private void DrawRowConnectors(Graphics graphics, List<object> lines)
+		{
+			RowConnectorStyle style = this.displayLayout.RowConnectorStyleResolved;
+			if (style == RowConnectorStyle.None)
+				return;
+			using (Pen pen = new Pen(SystemColors.ControlDark))
+			{
+				pen.DashStyle = style == RowConnectorStyle.Dotted ? System.Drawing.Drawing2D.DashStyle.Dot : style == RowConnectorStyle.Dashed ? System.Drawing.Drawing2D.DashStyle.Dash : System.Drawing.Drawing2D.DashStyle.Solid;
+				for (int i = 0; i < lines.Count; i++)
+				{
+					UltraGridRow row = lines[i] as UltraGridRow;
+					if (row == null || row.IsGroupByRow || row.ParentRow == null)
+						continue;
+					int parent = lines.IndexOf(row.ParentRow);
+					if (parent < 0)
+						continue;
+					int x = this.RowIndent(row.ParentRow.Band) - BandIndent + 7;
+					int top = parent * this.LineHeight - this.scrollOffset + this.LineHeight / 2 + 5;
+					int y = i * this.LineHeight - this.scrollOffset + this.LineHeight / 2;
+					graphics.DrawLine(pen, x, top, x, y);
+					graphics.DrawLine(pen, x, y, this.RowIndent(row.Band) - BandIndent + 2, y);
+				}
 			}
 		}
 

@@ -84,6 +84,9 @@ namespace Infragistics.Win.UltraWinGrid
 				this.AfterRowEditTemplateClosed(this, new AfterRowEditTemplateClosedEventArgs(template));
 		}
 
+		private UltraGridCell lastCellDown;
+		private int lastCellDownTime;
+
 		/// <summary>A double click on a cell raises DoubleClickCell and DoubleClickRow (cell area); on a row of a band that has a row edit template it shows the template for the row.</summary>
 		protected override void OnMouseDoubleClick(MouseEventArgs e)
 		{
@@ -752,6 +755,10 @@ namespace Infragistics.Win.UltraWinGrid
 			System.Windows.Forms.TextBox box = new System.Windows.Forms.TextBox();
 			box.Text = header.Caption;
 			box.Bounds = new System.Drawing.Rectangle(0, 0, 200, 20);
+			// Over the header where the grid shows it.
+			foreach (KeyValuePair<HeaderBase, Rectangle> shown in this.GetHeaderBounds())
+				if (shown.Key == header && shown.Value.Width > 0)
+					box.Bounds = shown.Value;
 			box.KeyDown += (s, e) =>
 			{
 				if (e.KeyCode == System.Windows.Forms.Keys.Enter)
@@ -976,7 +983,10 @@ namespace Infragistics.Win.UltraWinGrid
 			if ((rows.Count == 0 && !addRow) || rows.Band.HiddenResolved || this.AddCardAreaLines(rows, lines))
 				return;
 			if (rows.Band.ColHeadersVisible)
+			{
+				this.AddGroupHeaderLine(rows, lines);
 				lines.Add(rows);
+			}
 			if (this.ShowsFilterRow(rows.Band))
 			{
 				this.AddFilterOperatorLine(rows, lines);
@@ -1004,7 +1014,9 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The bounds of the band's shown columns (ordered by visible position) on the line at y: a button column is two lines wide, a column whose width was set is that wide, the others share the rest.</summary>
 		private List<KeyValuePair<UltraGridColumn, Rectangle>> GetCellBounds(UltraGridBand band, int y)
 		{
-			List<UltraGridColumn> columns = band.Columns.Where(c => !c.Hidden).OrderBy(c => c.Header.VisiblePosition).ToList();
+			// Columns whose header is fixed on the left (where the layout uses fixed headers) come first, those fixed on the right last.
+			Func<UltraGridColumn, bool> fixedOnLeft = c => this.displayLayout.UseFixedHeaders && c.Header.Fixed && c.Header.FixOnRight != DefaultableBoolean.True;
+			List<UltraGridColumn> columns = band.Columns.Where(c => !c.Hidden && !this.HiddenByCollapsedGroup(c)).OrderBy(c => c.Header.VisiblePosition).OrderBy(GroupOrder).OrderBy(c => c.Header.FixOnRight == DefaultableBoolean.True ? 2 : fixedOnLeft(c) ? 0 : 1).ToList();
 			int indent = this.RowIndent(band) + this.RowSelectorWidth(band);
 			int buttonWidth = 2 * this.LineHeight;
 			int buttonColumns = columns.Count(c => c.Style == ColumnStyle.Button);
@@ -1018,19 +1030,50 @@ namespace Infragistics.Win.UltraWinGrid
 			List<KeyValuePair<UltraGridColumn, Rectangle>> bounds = new List<KeyValuePair<UltraGridColumn, Rectangle>>();
 			// Unless the columns are auto-fitted, a shared width is at least the caption's; wider lines scroll sideways (hScrollBar).
 			bool autoFit = this.displayLayout.AutoFitStyle == AutoFitStyle.ResizeAllColumns;
+			// Auto-fitted columns that all have a set width are scaled in proportion so that the line fills the grid.
+			double fit = autoFit && textColumns == 0 && setWidths > 0 ? (double)room / setWidths : 0;
 			int x = indent - this.hScrollOffset;
+			int fixedLeft = indent;
 			foreach (UltraGridColumn column in columns)
 			{
-				int columnWidth = column.Style == ColumnStyle.Button ? buttonWidth : column.WidthSet ? Math.Min(column.Width, Math.Max(0, room - setUsed)) : width;
+				int columnWidth = column.Style == ColumnStyle.Button ? buttonWidth : column.WidthSet ? (fit > 0 ? (int)(column.Width * fit) : Math.Min(column.Width, Math.Max(0, room - setUsed))) : width;
 				if (!autoFit && column.Style != ColumnStyle.Button && !column.WidthSet)
 					columnWidth = Math.Max(columnWidth, TextRenderer.MeasureText(column.Header.Caption ?? column.Key ?? string.Empty, this.Font).Width + 16);
 				if (column.Style != ColumnStyle.Button && column.WidthSet)
 					setUsed += columnWidth;
-				int left = Math.Max(x, indent);
+				// A column fixed on the left stays at the left edge and the others scroll under it.
+				if (fixedOnLeft(column))
+				{
+					bounds.Add(new KeyValuePair<UltraGridColumn, Rectangle>(column, new Rectangle(fixedLeft, y, columnWidth, this.LineHeight)));
+					fixedLeft += columnWidth;
+					x += columnWidth;
+					continue;
+				}
+				int left = Math.Max(x, fixedLeft);
 				bounds.Add(new KeyValuePair<UltraGridColumn, Rectangle>(column, new Rectangle(left, y, Math.Max(0, x + columnWidth - left), this.LineHeight)));
 				x += columnWidth;
 			}
 			this.linesWidth = Math.Max(this.linesWidth, x + this.hScrollOffset);
+			// When the line is wider than the grid, the columns fixed on the right stay at its right edge and the others scroll under them.
+			int fixedRight = 0;
+			for (int i = 0; i < columns.Count; i++)
+				if (columns[i].Header.FixOnRight == DefaultableBoolean.True)
+					fixedRight += columns[i].Style == ColumnStyle.Button ? buttonWidth : bounds[i].Value.Width;
+			if (fixedRight > 0 && x > this.ClientSize.Width)
+			{
+				int edge = this.ClientSize.Width - fixedRight;
+				for (int i = 0; i < bounds.Count; i++)
+				{
+					Rectangle r = bounds[i].Value;
+					if (columns[i].Header.FixOnRight == DefaultableBoolean.True)
+					{
+						bounds[i] = new KeyValuePair<UltraGridColumn, Rectangle>(columns[i], new Rectangle(edge, y, r.Width, r.Height));
+						edge += r.Width;
+					}
+					else if (r.Right > this.ClientSize.Width - fixedRight)
+						bounds[i] = new KeyValuePair<UltraGridColumn, Rectangle>(columns[i], new Rectangle(Math.Min(r.X, this.ClientSize.Width - fixedRight), y, Math.Max(0, this.ClientSize.Width - fixedRight - Math.Min(r.X, this.ClientSize.Width - fixedRight)), r.Height));
+				}
+			}
 			return bounds;
 		}
 
@@ -1169,7 +1212,8 @@ namespace Infragistics.Win.UltraWinGrid
 			this.Invalidate();
 		}
 
-		protected override void OnPaint(PaintEventArgs e)
+		/// <summary>Draws the background picture, the rows and their lines (OnPaint fades them by the layout's alpha level).</summary>
+		private void PaintGrid(PaintEventArgs e)
 		{
 			this.SyncUIElement();
 			this.linesWidth = 0;
@@ -1186,7 +1230,7 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 				if (this.DrawGroupByLine(e.Graphics, lines, i))
 					continue;
-				if (this.DrawFilterOperatorLine(e.Graphics, lines, i, flags))
+				if (this.DrawFilterOperatorLine(e.Graphics, lines, i, flags) || this.DrawGroupHeaderLine(e.Graphics, lines, i, flags))
 					continue;
 				int y = i * this.LineHeight - this.scrollOffset;
 				if (y + this.LineHeight < 0 || y > this.ClientSize.Height)
@@ -1281,6 +1325,9 @@ namespace Infragistics.Win.UltraWinGrid
 					{
 						// A check box column's cells show a check box.
 						object check = cell.Value;
+						if (IsOptionColumn(bounds.Key))
+							DrawOption(e.Graphics, cellBounds, check);
+						else
 						ControlPaint.DrawCheckBox(e.Graphics, cellBounds.X + 3, cellBounds.Y + (cellBounds.Height - 13) / 2, 13, 13, ButtonState.Flat | (check is bool && (bool)check ? ButtonState.Checked : ButtonState.Normal));
 						continue;
 					}
@@ -1330,8 +1377,51 @@ namespace Infragistics.Win.UltraWinGrid
 				if (row != null)
 					e.Graphics.DrawLine(SystemPens.ControlLight, this.RowIndent(band), y + this.LineHeight - 1, this.ClientSize.Width, y + this.LineHeight - 1);
 			}
+			this.DrawRowConnectors(e.Graphics, lines);
 			this.DrawDataAreaFilter(e.Graphics);
+			this.DrawEmptyMessage(e.Graphics, lines.Count * this.LineHeight - this.scrollOffset);
 			this.UpdateHorizontalScrollBar();
+			this.UpdateVerticalScrollBar(lines.Count * this.LineHeight);
+		}
+
+		/// <summary>With no data source, no rows in it, or no row shown, draws the message enabled for that case (its text and image in its appearance) below the lines.</summary>
+		private void DrawEmptyMessage(Graphics graphics, int top)
+		{
+			UltraGridOverride o = this.displayLayout.Override;
+			DefaultableBoolean enabled;
+			string text;
+			Appearance appearance;
+			if (this.DataSource == null)
+			{
+				enabled = this.displayLayout.NoDataSourceMessageEnabled;
+				text = this.displayLayout.NoDataSourceMessageText;
+				appearance = this.displayLayout.NoDataSourceMessageAppearance;
+			}
+			else if (this.rows.Count == 0)
+			{
+				enabled = o.NoRowsInDataSourceMessageEnabled;
+				text = o.NoRowsInDataSourceMessageText;
+				appearance = o.NoRowsInDataSourceMessageAppearance;
+			}
+			else if (this.rows.Cast<UltraGridRow>().All(r => r.HiddenResolved))
+			{
+				enabled = o.NoVisibleRowsMessageEnabled;
+				text = o.NoVisibleRowsMessageText;
+				appearance = o.NoVisibleRowsMessageAppearance;
+			}
+			else
+				return;
+			if (enabled != DefaultableBoolean.True)
+				return;
+			Rectangle area = new Rectangle(0, Math.Max(0, top), this.ClientSize.Width, Math.Max(0, this.ClientSize.Height - Math.Max(0, top)));
+			Image image = appearance.Image as Image;
+			if (image != null)
+			{
+				graphics.DrawImage(image, area.X + (area.Width - image.Width) / 2, area.Y + area.Height / 2 - image.Height - 4, image.Width, image.Height);
+				area = new Rectangle(area.X, area.Y + area.Height / 2, area.Width, area.Height / 2);
+			}
+			TextRenderer.DrawText(graphics, text ?? string.Empty, this.Font, area, appearance.ForeColor.IsEmpty ? SystemColors.GrayText : appearance.ForeColor,
+				TextFormatFlags.HorizontalCenter | (image != null ? TextFormatFlags.Top : TextFormatFlags.VerticalCenter) | TextFormatFlags.WordBreak | TextFormatFlags.NoPrefix);
 		}
 
 		/// <summary>A draw filter that asks for the data area's element (rows and columns region) draws after it.</summary>
@@ -1380,7 +1470,7 @@ namespace Infragistics.Win.UltraWinGrid
 				base.OnMouseDown(e);
 				return;
 			}
-			if (e.Button == MouseButtons.Left && this.OnFilterOperatorLineMouseDown(e.Location))
+			if (e.Button == MouseButtons.Left && (this.OnFilterOperatorLineMouseDown(e.Location) || this.OnGroupHeaderMouseDown(e.Location)))
 			{
 				base.OnMouseDown(e);
 				return;
@@ -1394,10 +1484,18 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 			if (cell != null)
 			{
+				this.lastCellDown = cell;
+				this.lastCellDownTime = Environment.TickCount;
+				UltraGridCell anchor = this.activeCell;
 				this.ActiveRow = cell.Row;
 				this.ActiveCell = cell;
 				BeforeSelectChangeEventArgs before = new BeforeSelectChangeEventArgs(typeof(UltraGridCell));
-				if (this.GetSelectTypeCell(cell.Band) == SelectType.Single && !(this.selected.Cells.Count == 1 && this.selected.Cells[0] == cell)
+				if ((Control.ModifierKeys & Keys.Shift) != 0 && anchor != null && anchor.Band == cell.Band && this.GetSelectTypeCell(cell.Band) != SelectType.Single
+					&& this.GetCellClickAction(cell.Column) == CellClickAction.CellSelect && !this.OnBeforeSelectChange(before))
+					this.SelectCellRange(this.cellRangeAnchor != null && this.cellRangeAnchor.Band == cell.Band ? this.cellRangeAnchor : anchor, cell);
+				else if ((Control.ModifierKeys & Keys.Shift) == 0 && this.RangeSelected(cell))
+					this.selected.Cells.Reset();
+				else if (this.GetSelectTypeCell(cell.Band) == SelectType.Single && !(this.selected.Cells.Count == 1 && this.selected.Cells[0] == cell)
 					&& !this.OnBeforeSelectChange(before))
 				{
 					this.selected.Cells.Reset();
@@ -1624,10 +1722,12 @@ namespace Infragistics.Win.UltraWinGrid
 			if (!filterCell && cell.EditorResolved is CheckEditor)
 			{
 				object value = cell.Value;
-				bool check = !(value is bool && (bool)value);
+				bool check = IsOptionColumn(cell.Column) || !(value is bool && (bool)value);
 				this.SetEditorValue(cell, check);
 				this.RaiseCellChange(cell);
 				this.CommitCellValue(cell, check);
+				if (IsOptionColumn(cell.Column))
+					this.ClearOtherOptions(cell);
 				return true;
 			}
 			if (!filterCell && this.EditCheckedItems(cell, bounds.Value))
@@ -1664,6 +1764,19 @@ namespace Infragistics.Win.UltraWinGrid
 				this.AttachAutoComplete(combo, cell, items);
 				control = combo;
 			}
+			else if (!filterCell && cell.Column.Style == ColumnStyle.DropDownList && cell.Value is DateTime)
+			{
+				// A date cell whose column allows no typing gets a date picker: its drop-down calendar picks the date, typed keys are dropped.
+				System.Globalization.DateTimeFormatInfo format = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat;
+				DateTimePicker picker = new DateTimePicker { Format = DateTimePickerFormat.Custom, CustomFormat = format.ShortDatePattern + " " + format.LongTimePattern, Value = (DateTime)cell.Value };
+				picker.ValueChanged += (s, e) =>
+				{
+					this.SetEditorValue(cell, picker.Value);
+					this.RaiseCellChange(cell);
+				};
+				picker.KeyPress += (s, e) => e.Handled = true;
+				control = picker;
+			}
 			else
 			{
 				object value = cell.Value;
@@ -1691,6 +1804,12 @@ namespace Infragistics.Win.UltraWinGrid
 				foreach (ValueListItem item in items)
 					list.DropDownWidth = Math.Max(list.DropDownWidth, TextRenderer.MeasureText(item.DisplayText ?? string.Empty, this.Font).Width + SystemInformation.VerticalScrollBarWidth + 4);
 			control.KeyDown += this.OnEditControlKeyDown;
+			// The second press of a double click lands on the editor that the first press opened: it is the cell's double click.
+			control.MouseDown += (s, e) =>
+			{
+				if (e.Button == MouseButtons.Left && cell == this.lastCellDown && Environment.TickCount - this.lastCellDownTime <= SystemInformation.DoubleClickTime)
+					this.BeginInvoke((MethodInvoker)(() => this.OnMouseDoubleClick(new MouseEventArgs(MouseButtons.Left, 2, control.Left + e.X, control.Top + e.Y, 0))));
+			};
 			control.Leave += (s, e) => { if (!this.PickingSuggestion) this.EndCellEdit(true); };
 			this.editCell = cell;
 			this.editControl = control;
@@ -2185,6 +2304,33 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		/// <summary>Where a click selects rows, the row becomes the one selected row (raising BeforeSelectChange, whose cancel keeps the selection, then AfterSelectChange).</summary>
+		/// <summary>The cell a Shift+click range starts from: the cell of the last click without Shift.</summary>
+		private UltraGridCell cellRangeAnchor;
+
+		/// <summary>A click without Shift on a cell-selecting column starts a new range there; true where a range of several cells was selected (the click clears it).</summary>
+		private bool RangeSelected(UltraGridCell cell)
+		{
+			if (this.GetCellClickAction(cell.Column) != CellClickAction.CellSelect)
+				return false;
+			this.cellRangeAnchor = cell;
+			return this.selected.Cells.Count > 1;
+		}
+
+		/// <summary>Shift+click: selects the block of cells between the anchor and the clicked cell (rows in their shown order, columns in their shown order).</summary>
+		private void SelectCellRange(UltraGridCell anchor, UltraGridCell cell)
+		{
+			List<UltraGridRow> rows = this.GetShownRowBounds().Select(r => r.Key).Where(r => r.Band == cell.Band).ToList();
+			List<UltraGridColumn> columns = cell.Band.Columns.Cast<UltraGridColumn>().Where(c => !c.Hidden).OrderBy(c => c.Header.VisiblePosition).ThenBy(c => c.Index).ToList();
+			int r1 = rows.IndexOf(anchor.Row), r2 = rows.IndexOf(cell.Row), c1 = columns.IndexOf(anchor.Column), c2 = columns.IndexOf(cell.Column);
+			if (r1 < 0 || r2 < 0 || c1 < 0 || c2 < 0)
+				return;
+			this.selected.Cells.Reset();
+			this.selected.Rows.Reset();
+			for (int r = Math.Min(r1, r2); r <= Math.Max(r1, r2); r++)
+				for (int c = Math.Min(c1, c2); c <= Math.Max(c1, c2); c++)
+					this.selected.Cells.Add(rows[r].Cells[columns[c]]);
+		}
+
 		private void SelectRowOnClick(UltraGridRow row)
 		{
 			if (this.displayLayout.Override.CellClickAction == CellClickAction.RowSelect && this.displayLayout.Override.SelectTypeRow == SelectType.Single && row.ListObject != null
@@ -2231,10 +2377,27 @@ namespace Infragistics.Win.UltraWinGrid
 				this.MoveActiveRow(e.KeyCode == Keys.Down ? 1 : -1);
 			else if ((e.KeyCode == Keys.Left || e.KeyCode == Keys.Right) && this.activeCell != null)
 				this.PerformAction(e.KeyCode == Keys.Right ? UltraGridAction.NextCell : UltraGridAction.PrevCell);
+			else if (e.Control && this.activeCell != null && this.MultiCellKey(e.KeyCode).HasValue)
+				this.PerformAction(this.MultiCellKey(e.KeyCode).Value);
 			else
 				return;
 			e.Handled = true;
 			this.Invalidate();
+		}
+
+		/// <summary>Ctrl+C, X, V, Z and Y: the multi-cell operation the key stands for, where the layout's AllowMultiCellOperations allows it.</summary>
+		private UltraGridAction? MultiCellKey(Keys key)
+		{
+			AllowMultiCellOperation allowed = this.displayLayout.Override.AllowMultiCellOperations;
+			switch (key)
+			{
+				case Keys.C: return (allowed & AllowMultiCellOperation.Copy) != 0 ? UltraGridAction.Copy : (UltraGridAction?)null;
+				case Keys.X: return (allowed & AllowMultiCellOperation.Cut) != 0 ? UltraGridAction.Cut : (UltraGridAction?)null;
+				case Keys.V: return (allowed & AllowMultiCellOperation.Paste) != 0 ? UltraGridAction.Paste : (UltraGridAction?)null;
+				case Keys.Z: return (allowed & AllowMultiCellOperation.Undo) != 0 ? UltraGridAction.Undo : (UltraGridAction?)null;
+				case Keys.Y: return (allowed & AllowMultiCellOperation.Redo) != 0 ? UltraGridAction.Redo : (UltraGridAction?)null;
+			}
+			return null;
 		}
 
 		/// <summary>Typing a character on the active cell puts it in edit mode with that character (not where a click selects rows).</summary>

@@ -69,7 +69,8 @@ namespace Infragistics.Win.UltraWinGrid
 		internal PropertyDescriptor Property { get; set; }
 
 		public bool Hidden { get; set; }
-		public bool HiddenWhenParentGroupCollapsed { get; set; }
+		/// <summary>Whether the column hides while its group is collapsed (on unless set off).</summary>
+		public bool HiddenWhenParentGroupCollapsed { get; set; } = true;
 		public bool LockedWidth { get; set; }
 		private int width = 100;
 		/// <summary>The column's width; once set (by code, the designer or an auto-resize) the grid draws the column at it.</summary>
@@ -226,7 +227,7 @@ namespace Infragistics.Win.UltraWinGrid
 			{
 				if (this.editor != null)
 					return this.editor;
-				bool isBool = (this.Property != null && (this.Property.PropertyType == typeof(bool) || this.Property.PropertyType == typeof(bool?))) || this.Style == ColumnStyle.CheckBox || this.Style == ColumnStyle.TriStateCheckBox;
+				bool isBool = (this.Property != null && (this.Property.PropertyType == typeof(bool) || this.Property.PropertyType == typeof(bool?))) || this.Style == ColumnStyle.CheckBox || this.Style == ColumnStyle.TriStateCheckBox || UltraGrid.IsOptionColumn(this);
 				return this.defaultEditor ?? (this.defaultEditor = isBool ? (EmbeddableEditorBase)new CheckEditor() : new EditorWithText());
 			}
 		}

@@ -105,7 +105,18 @@ namespace Infragistics.Win.UltraWinGrid
 
 		private ViewStyleBand viewStyleBand;
 		public ViewStyle ViewStyle { get; set; }
-		public RowConnectorStyle RowConnectorStyle { get; set; }
+		/// <summary>Setting it redraws the grid's row connectors.</summary>
+		public RowConnectorStyle RowConnectorStyle
+		{
+			get { return this.rowConnectorStyle; }
+			set
+			{
+				this.rowConnectorStyle = value;
+				if (this.Grid != null)
+					this.Grid.Invalidate();
+			}
+		}
+		private RowConnectorStyle rowConnectorStyle;
 		public Infragistics.Win.UltraWinScrollBar.ScrollBarLook ScrollBarLook { get; set; } = new Infragistics.Win.UltraWinScrollBar.ScrollBarLook();
 		/// <summary>The rows of the grid this layout belongs to.</summary>
 		public RowsCollection Rows { get { return this.Grid.Rows; } }

@@ -18,8 +18,62 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 
 		public EditAsType EditAs { get; set; }
 		public int NonAutoSizeHeight { get; set; }
-		public SpinButtonDisplayStyle SpinButtonDisplayStyle { get; set; }
+		private SpinButtonDisplayStyle spinButtonDisplayStyle;
+
+		/// <summary>Where the spin buttons show: on the left, on the right, or None.</summary>
+		public SpinButtonDisplayStyle SpinButtonDisplayStyle
+		{
+			get { return this.spinButtonDisplayStyle; }
+			set
+			{
+				this.spinButtonDisplayStyle = value;
+				SpinButtonsStrip.Show(this, value != SpinButtonDisplayStyle.None, value == SpinButtonDisplayStyle.OnLeft, this.Spin);
+			}
+		}
+
 		public bool SpinWrap { get; set; }
+
+		/// <summary>
+		/// One spin step (direction +1 up, -1 down) of the shown date by SpinIncrement (a day while unset), or of a number by SpinIncrement
+		/// (1 while unset); past MaxValue it wraps to MinValue with SpinWrap, else stops there, and the same below MinValue.
+		/// </summary>
+		private void Spin(int direction)
+		{
+			DateTime shown;
+			if (this.value is DateTime)
+			{
+				DateTime d = DateTime.TryParse(this.Text, out shown) ? shown : (DateTime)this.value;
+				DateTimeIncrement step = this.SpinIncrement as DateTimeIncrement ?? new DateTimeIncrement(0, 0, 1, 0, 0, 0, 0);
+				d = d.AddYears(direction * step.Years).AddMonths(direction * step.Months).AddDays(direction * step.Days).AddHours(direction * step.Hours)
+					.AddMinutes(direction * step.Minutes).AddSeconds(direction * step.Seconds).AddMilliseconds(direction * step.Milliseconds);
+				if (this.MaxValue is DateTime && d > (DateTime)this.MaxValue)
+					d = this.SpinWrap && this.MinValue is DateTime ? (DateTime)this.MinValue : (DateTime)this.MaxValue;
+				else if (this.MinValue is DateTime && d < (DateTime)this.MinValue)
+					d = this.SpinWrap && this.MaxValue is DateTime ? (DateTime)this.MaxValue : (DateTime)this.MinValue;
+				this.Value = d;
+				return;
+			}
+			decimal n;
+			if (!decimal.TryParse(this.Text, out n))
+				return;
+			n += direction * (this.SpinIncrement == null ? 1m : Convert.ToDecimal(this.SpinIncrement));
+			if (this.MaxValue != null && n > Convert.ToDecimal(this.MaxValue))
+				n = Convert.ToDecimal(this.SpinWrap && this.MinValue != null ? this.MinValue : this.MaxValue);
+			else if (this.MinValue != null && n < Convert.ToDecimal(this.MinValue))
+				n = Convert.ToDecimal(this.SpinWrap && this.MaxValue != null ? this.MaxValue : this.MinValue);
+			this.Value = n;
+		}
+
+		/// <summary>The Up and Down keys spin the value.</summary>
+		protected override void OnKeyDown(KeyEventArgs e)
+		{
+			if (e.KeyCode == Keys.Up || e.KeyCode == Keys.Down)
+			{
+				this.Spin(e.KeyCode == Keys.Up ? 1 : -1);
+				e.Handled = true;
+			}
+			base.OnKeyDown(e);
+		}
 		public bool Nullable { get; set; }
 		public object SpinIncrement { get; set; }
 		public string InputMask { get; set; }

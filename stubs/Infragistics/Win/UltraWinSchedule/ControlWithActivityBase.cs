@@ -9,8 +9,14 @@ namespace Infragistics.Win.UltraWinSchedule
 		public event AppointmentResizingHandler AppointmentResizing;
 		public event AppointmentResizedHandler AppointmentResized;
 
-		/// <summary>The owner whose appointments have the focus.</summary>
-		public Owner ActiveOwner { get; set; }
+		private Owner activeOwner;
+
+		/// <summary>The owner whose appointments have the focus; a change redraws the control.</summary>
+		public Owner ActiveOwner
+		{
+			get { return this.activeOwner; }
+			set { this.activeOwner = value; this.Invalidate(); }
+		}
 
 		/// <summary>The owner whose part of the control is under the point (null in this base: the stand-in lays out no owners).</summary>
 		public virtual Owner OwnerFromPoint(System.Drawing.Point point)

@@ -20,7 +20,39 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>Whether the date may be empty: a null Value, or Delete or Backspace pressed in the control, empties it.</summary>
 		public bool AllowNull { get; set; } = true;
 		public UltraCalendarInfo CalendarInfo { get; set; }
-		public bool SpinButtonsVisible { get; set; }
+		private bool spinButtonsVisible;
+
+		/// <summary>Whether spin buttons show before the drop-down arrow; each press moves the date by SpinButtonIncrementValue SpinButtonIncrement units.</summary>
+		public bool SpinButtonsVisible
+		{
+			get { return this.spinButtonsVisible; }
+			set
+			{
+				this.spinButtonsVisible = value;
+				Infragistics.Win.UltraWinEditors.SpinButtonsStrip.Show(this, value, false, this.Spin, SystemInformation.VerticalScrollBarWidth + 2);
+			}
+		}
+
+		/// <summary>
+		/// One spin step (direction +1 or -1) of the date by SpinButtonIncrementValue (1 while unset) units; past the last date (the
+		/// CalendarInfo's, else the picker's) it goes on from the first with SpinWrap, else stops there, and the same before the first.
+		/// </summary>
+		private void Spin(int direction)
+		{
+			if (this.isNull)
+				return;
+			int n = direction * Math.Max(1, this.SpinButtonIncrementValue);
+			DateTime date = base.Value;
+			date = this.SpinButtonIncrement == SpinIncrementUnit.Weeks ? date.AddDays(7 * n) : this.SpinButtonIncrement == SpinIncrementUnit.Months ? date.AddMonths(n)
+				: this.SpinButtonIncrement == SpinIncrementUnit.Years ? date.AddYears(n) : date.AddDays(n);
+			DateTime first = this.CalendarInfo != null ? this.CalendarInfo.MinDate : this.MinDate;
+			DateTime last = this.CalendarInfo != null ? this.CalendarInfo.MaxDate : this.MaxDate;
+			if (date > last)
+				date = this.SpinWrap ? first : last;
+			else if (date < first)
+				date = this.SpinWrap ? last : first;
+			this.Value = date;
+		}
 		public SpinButtonIntervalSettings SpinButtonIntervalSettings { get; } = new SpinButtonIntervalSettings();
 		public SpinIncrementUnit SpinButtonIncrement { get; set; }
 		public int SpinButtonIncrementValue { get; set; }

@@ -202,19 +202,21 @@ namespace Infragistics.Win.UltraWinSchedule
 			return y >= 0 && column >= 0 && column < 7 && row < this.WeeksShown;
 		}
 
-		/// <summary>The activities of the date as they are listed in its cell: holidays, appointments, then notes.</summary>
+		/// <summary>The activities of the date as they are listed in its cell: holidays, appointments, then notes;
+		/// with owners shown separately and an active owner set, only that owner's appointments and notes.</summary>
 		private System.Collections.Generic.List<object> GetActivities(System.DateTime date)
 		{
 			System.Collections.Generic.List<object> activities = new System.Collections.Generic.List<object>();
 			UltraCalendarInfo info = this.CalendarInfo;
+			Owner only = this.OwnerDisplayStyle == OwnerDisplayStyle.Separate ? this.ActiveOwner : null;
 			foreach (Holiday holiday in info.Holidays)
 				if (holiday.StartDate.Date <= date && date <= holiday.EndDate.Date)
 					activities.Add(holiday);
 			foreach (Appointment appointment in info.Appointments)
-				if (appointment.StartDateTime.Date == date)
+				if (appointment.StartDateTime.Date == date && (only == null || appointment.OwnerKey == only.Key))
 					activities.Add(appointment);
 			foreach (Note note in info.Notes)
-				if (note.Date.Date == date)
+				if (note.Date.Date == date && (only == null || note.Owner == only))
 					activities.Add(note);
 			return activities;
 		}

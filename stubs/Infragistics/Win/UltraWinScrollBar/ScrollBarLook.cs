@@ -16,8 +16,26 @@ namespace Infragistics.Win.UltraWinScrollBar
 		public DefaultableBoolean ShowMinMaxButtons { get; set; }
 		public Appearance ButtonAppearanceHorizontal { get; set; } = new Appearance();
 		public Appearance ButtonAppearanceVertical { get; set; } = new Appearance();
-		public int VerticalScrollBarWidth { get; set; }
-		public int HorizontalScrollBarHeight { get; set; }
+		private int verticalScrollBarWidth;
+		private int horizontalScrollBarHeight;
+
+		/// <summary>Raised when a scroll bar size changes, so that the control drawing the bars draws them again.</summary>
+		internal event EventHandler Changed;
+
+		/// <summary>The vertical bar's width (0: the system's).</summary>
+		public int VerticalScrollBarWidth
+		{
+			get { return this.verticalScrollBarWidth; }
+			set { this.verticalScrollBarWidth = value; if (this.Changed != null) this.Changed(this, EventArgs.Empty); }
+		}
+
+		/// <summary>The horizontal bar's height (0: the system's).</summary>
+		public int HorizontalScrollBarHeight
+		{
+			get { return this.horizontalScrollBarHeight; }
+			set { this.horizontalScrollBarHeight = value; if (this.Changed != null) this.Changed(this, EventArgs.Empty); }
+		}
+
 		public int VerticalScrollBarArrowHeight { get; set; }
 		public int HorizontalScrollBarArrowWidth { get; set; }
 

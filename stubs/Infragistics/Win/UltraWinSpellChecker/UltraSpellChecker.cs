@@ -1,4 +1,5 @@
-// Stand-in for the vendor control library (not its code): checks the spelling of text in controls (the stand-in has no dictionary: it finds no mistakes).
+// Stand-in for the vendor control library (not its code): checks the spelling of text in controls. WeCantSpell.Hunspell checks the words
+// and makes the suggestions, against the machine's Hunspell dictionary (/usr/share/hunspell/en_US.dic and .aff, Debian's hunspell-en-us).
 using System;
 using System.ComponentModel;
 using System.Windows.Forms;
@@ -20,17 +21,82 @@ namespace Infragistics.Win.UltraWinSpellChecker
 		public ContainerControl ContainingControl { get; set; }
 		public SpellCheckingMode Mode { get; set; }
 
-		/// <summary>Checks the control's (or editor's) text in the spell check dialog; with no mistakes found there is nothing to show, and NoErrorsFound is raised.</summary>
+		/// <summary>Checks the control's (or editor's) text in the modal spell check dialog; with no mistakes found no dialog is shown, and NoErrorsFound is raised.</summary>
 		public void ShowSpellCheckDialog(object spellCheckTarget)
 		{
-			this.OnNoErrorsFound(new NoErrorsFoundEventArgs(spellCheckTarget));
+			SpellCheckDialog dialog = this.StartCheck(spellCheckTarget);
+			if (dialog != null)
+				dialog.ShowDialog(this.ContainingControl);
 		}
 
-		/// <summary>Checks the control's text in a dialog that is not modal; with no mistakes found no dialog is shown (null is returned), and NoErrorsFound is raised.</summary>
+		/// <summary>Checks the control's text in the spell check dialog, not modal unless ShowDialogsModal; with no mistakes found no dialog is shown (null is returned), and NoErrorsFound is raised.</summary>
 		public ISpellCheckDialog ShowSpellCheck(object spellCheckTarget)
 		{
+			SpellCheckDialog dialog = this.StartCheck(spellCheckTarget);
+			if (dialog != null && this.ShowDialogsModal)
+				dialog.ShowDialog(this.ContainingControl);
+			else if (dialog != null)
+				dialog.Show(this.ContainingControl);
+			return dialog;
+		}
+
+		/// <summary>The dialog on the target's first mistake (after the SpellError handlers had their say), or null after raising NoErrorsFound.</summary>
+		private SpellCheckDialog StartCheck(object spellCheckTarget)
+		{
+			TextBoxBase box = TextOf(spellCheckTarget);
+			SpellCheckDialog dialog = new SpellCheckDialog(this, box);
+			if (dialog.MoveTo(0))
+			{
+				dialog.FormClosed += delegate { this.OnSpellCheckDialogClosed(new SpellCheckDialogClosedEventArgs()); };
+				return dialog;
+			}
+			dialog.Dispose();
 			this.OnNoErrorsFound(new NoErrorsFoundEventArgs(spellCheckTarget));
 			return null;
+		}
+
+		/// <summary>The text box holding the target's text: the control itself, or an editor's text box.</summary>
+		private static TextBoxBase TextOf(object target)
+		{
+			if (target is EditorWithText)
+				return ((EditorWithText)target).TextBox;
+			return (TextBoxBase)target;
+		}
+
+		private static WeCantSpell.Hunspell.WordList dictionary;
+
+		/// <summary>The Hunspell dictionary of this machine, read once.</summary>
+		private static WeCantSpell.Hunspell.WordList Dictionary
+		{
+			get
+			{
+				const string dic = "/usr/share/hunspell/en_US.dic";
+				if (dictionary == null && !System.IO.File.Exists(dic))
+					throw new System.IO.FileNotFoundException("No spelling dictionary: install Debian's hunspell-en-us.", dic);
+				return dictionary ?? (dictionary = WeCantSpell.Hunspell.WordList.CreateFromFiles(dic));
+			}
+		}
+
+		private static readonly System.Text.RegularExpressions.Regex Word = new System.Text.RegularExpressions.Regex(@"\p{L}+(?:'\p{L}+)*");
+
+		/// <summary>The first misspelt word of the text starting at or after from, with the dictionary's suggestions, or null.</summary>
+		internal Error FindError(string text, int from)
+		{
+			for (System.Text.RegularExpressions.Match m = Word.Match(text, from); m.Success; m = m.NextMatch())
+			{
+				if (this.userDictionary.Contains(m.Value) || this.ignoredWords.Contains(m.Value) || Dictionary.Check(m.Value))
+					continue;
+				return new Error(m.Value, m.Index, m.Index + m.Length - 1, System.Linq.Enumerable.ToList(Dictionary.Suggest(m.Value)));
+			}
+			return null;
+		}
+
+		/// <summary>Raises SpellError for a mistake found and returns what its handlers chose.</summary>
+		internal SpellErrorEventArgs RaiseSpellError(Error error)
+		{
+			SpellErrorEventArgs e = new SpellErrorEventArgs(error);
+			this.OnSpellError(e);
+			return e;
 		}
 
 		/// <summary>Whether the checker's dialogs are shown modally.</summary>
@@ -58,9 +124,14 @@ namespace Infragistics.Win.UltraWinSpellChecker
 				this.SpellError(this, e);
 		}
 
-		/// <summary>The mistake under the point of the control's text: none, as the stand-in finds no mistakes.</summary>
+		/// <summary>The mistake under the point (in the control's client coordinates) of the control's text, or null.</summary>
 		public Error GetErrorAtPoint(object control, System.Drawing.Point point)
 		{
+			TextBoxBase box = TextOf(control);
+			int index = box.GetCharIndexFromPosition(point);
+			for (Error error = this.FindError(box.Text, 0); error != null; error = this.FindError(box.Text, error.EndIndex + 1))
+				if (error.StartIndex <= index && index <= error.EndIndex)
+					return error;
 			return null;
 		}
 
@@ -85,13 +156,17 @@ namespace Infragistics.Win.UltraWinSpellChecker
 			{
 				this.userDictionary.Add(word);
 				this.WriteUserDictionary();
+				this.UnderlineAll();
 			}
 		}
 
 		public void RemoveWordFromUserDictionary(string word)
 		{
 			if (this.userDictionary.Remove(word))
+			{
 				this.WriteUserDictionary();
+				this.UnderlineAll();
+			}
 		}
 
 		private string userDictionaryFile;
@@ -121,14 +196,52 @@ namespace Infragistics.Win.UltraWinSpellChecker
 		public void IgnoreAll(string word)
 		{
 			if (!this.ignoredWords.Contains(word))
+			{
 				this.ignoredWords.Add(word);
+				this.UnderlineAll();
+			}
 		}
 
 		private readonly System.Collections.Generic.Dictionary<Control, SpellCheckerSettings> settings = new System.Collections.Generic.Dictionary<Control, SpellCheckerSettings>();
 
+		/// <summary>Sets the control's settings; in AsYouType mode a checked rich text box gets its misspelt words underlined in red as its text changes.</summary>
 		public void SetSpellCheckerSettings(Control control, SpellCheckerSettings settings)
 		{
+			if (!this.settings.ContainsKey(control))
+				control.TextChanged += delegate { this.Underline(control); };
 			this.settings[control] = settings;
+			this.Underline(control);
+		}
+
+		private bool underlining;
+
+		/// <summary>Underlines the misspelt words of a checked rich text box in red (AsYouType mode), keeping its selection.</summary>
+		private void Underline(Control control)
+		{
+			RichTextBox box = control as RichTextBox;
+			SpellCheckerSettings settings = this.GetSpellCheckerSettings(control);
+			if (box == null || this.underlining || this.Mode != SpellCheckingMode.AsYouType || settings == null || !settings.SpellCheckingEnabled)
+				return;
+			this.underlining = true;
+			int start = box.SelectionStart, length = box.SelectionLength;
+			box.SelectAll();
+			box.SelectionFont = box.Font;
+			box.SelectionColor = box.ForeColor;
+			for (Error error = this.FindError(box.Text, 0); error != null; error = this.FindError(box.Text, error.EndIndex + 1))
+			{
+				box.Select(error.StartIndex, error.EndIndex - error.StartIndex + 1);
+				box.SelectionFont = new System.Drawing.Font(box.Font, System.Drawing.FontStyle.Underline);
+				box.SelectionColor = System.Drawing.Color.Red;
+			}
+			box.Select(start, length);
+			this.underlining = false;
+		}
+
+		/// <summary>Underlines again after the user dictionary or the ignored words changed.</summary>
+		private void UnderlineAll()
+		{
+			foreach (Control control in new System.Collections.Generic.List<Control>(this.settings.Keys))
+				this.Underline(control);
 		}
 
 		public SpellCheckerSettings GetSpellCheckerSettings(Control control)

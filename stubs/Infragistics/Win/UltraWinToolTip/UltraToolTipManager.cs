@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): gives controls tooltips (hands the popup on to a WinForms ToolTip).
+// Stand-in for the vendor control library (not its code): gives controls tooltips (hands the popup on to a WinForms ToolTip, with the Appearance's colours, balloon style and image icon).
 using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
@@ -115,6 +115,12 @@ namespace Infragistics.Win.UltraWinToolTip
 			UltraToolTipInfo info = this.GetUltraToolTip(component);
 			this.HideToolTip();
 			this.popup.ToolTipTitle = info.ToolTipTitle ?? this.ToolTipTitle ?? string.Empty;
+			// The look: the Appearance's colours (the system's tooltip colours while unset), a balloon for the balloon styles, the image's icon.
+			this.popup.BackColor = this.Appearance.BackColor.IsEmpty ? SystemColors.Info : this.Appearance.BackColor;
+			this.popup.ForeColor = this.Appearance.ForeColor.IsEmpty ? SystemColors.InfoText : this.Appearance.ForeColor;
+			this.popup.IsBalloon = this.DisplayStyle == ToolTipDisplayStyle.BalloonTip || this.DisplayStyle == ToolTipDisplayStyle.BalloonTipWithImage;
+			this.popup.ToolTipIcon = this.ToolTipImage == ToolTipImage.Info ? ToolTipIcon.Info : this.ToolTipImage == ToolTipImage.Warning ? ToolTipIcon.Warning
+				: this.ToolTipImage == ToolTipImage.Error ? ToolTipIcon.Error : ToolTipIcon.None;
 			this.popup.Show(info.ToolTipText ?? string.Empty, component, component.PointToClient(screenPoint), this.AutoPopDelay);
 			this.shownFor = component;
 		}

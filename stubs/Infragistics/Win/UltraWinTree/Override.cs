@@ -21,18 +21,55 @@ namespace Infragistics.Win.UltraWinTree
 		public DefaultableBoolean ReserveImageSpace { get; set; }
 		public Size ImageSize { get; set; }
 		public SelectType SelectionType { get; set; }
-		public NodeStyle NodeStyle { get; set; }
+		private NodeStyle nodeStyle;
+		public NodeStyle NodeStyle
+		{
+			get { return this.nodeStyle; }
+			set { this.nodeStyle = value; OnSettingChanged(); }
+		}
 		public int GlyphPadding { get; set; }
 		public int ItemHeight { get; set; }
 		public ShowExpansionIndicator ShowExpansionIndicator { get; set; }
 		public NodeDoubleClickAction NodeDoubleClickAction { get; set; }
 		public TipStyleNode TipStyleNode { get; set; }
-		public DefaultableBoolean Multiline { get; set; }
-		public int MaxLabelWidth { get; set; }
+		private DefaultableBoolean multiline;
+		private int maxLabelWidth, maxLabelHeight, nodeSpacingBefore, nodeSpacingAfter;
+		public DefaultableBoolean Multiline
+		{
+			get { return this.multiline; }
+			set { this.multiline = value; OnSettingChanged(); }
+		}
+		public int MaxLabelWidth
+		{
+			get { return this.maxLabelWidth; }
+			set { this.maxLabelWidth = value; OnSettingChanged(); }
+		}
 		public CellClickAction CellClickAction { get; set; }
-		public int MaxLabelHeight { get; set; }
-		public int NodeSpacingBefore { get; set; }
-		public int NodeSpacingAfter { get; set; }
+		public int MaxLabelHeight
+		{
+			get { return this.maxLabelHeight; }
+			set { this.maxLabelHeight = value; OnSettingChanged(); }
+		}
+		public int NodeSpacingBefore
+		{
+			get { return this.nodeSpacingBefore; }
+			set { this.nodeSpacingBefore = value; OnSettingChanged(); }
+		}
+		public int NodeSpacingAfter
+		{
+			get { return this.nodeSpacingAfter; }
+			set { this.nodeSpacingAfter = value; OnSettingChanged(); }
+		}
+
+		/// <summary>Raised when a setting that changes how nodes are drawn changes, so that the trees draw again.</summary>
+		internal static event EventHandler SettingChanged;
+
+		private void OnSettingChanged()
+		{
+			EventHandler handler = SettingChanged;
+			if (handler != null)
+				handler(this, EventArgs.Empty);
+		}
 		public SortType Sort { get; set; }
 		/// <summary>Compares two nodes (UltraTreeNode) when the nodes are sorted (null: by their text).</summary>
 		public System.Collections.IComparer SortComparer { get; set; }

@@ -57,6 +57,19 @@ namespace Infragistics.Win.UltraWinTree
 		public UltraTree()
 		{
 			this.nodes = new TreeNodesCollection(this, null);
+			Override.SettingChanged += this.OnOverrideSettingChanged;
+		}
+
+		/// <summary>A node setting of some override changed: the nodes are measured and drawn again.</summary>
+		private void OnOverrideSettingChanged(object sender, EventArgs e)
+		{
+			this.Invalidate();
+		}
+
+		protected override void Dispose(bool disposing)
+		{
+			Override.SettingChanged -= this.OnOverrideSettingChanged;
+			base.Dispose(disposing);
 		}
 
 		public TreeNodesCollection Nodes
@@ -113,7 +126,15 @@ namespace Infragistics.Win.UltraWinTree
 
 		public ScrollBarLook ScrollBarLook
 		{
-			get { return this.scrollBarLook ?? (this.scrollBarLook = new ScrollBarLook()); }
+			get
+			{
+				if (this.scrollBarLook == null)
+				{
+					this.scrollBarLook = new ScrollBarLook();
+					this.scrollBarLook.Changed += (sender, e) => this.Invalidate();
+				}
+				return this.scrollBarLook;
+			}
 			set { this.scrollBarLook = value; }
 		}
 
@@ -163,7 +184,13 @@ namespace Infragistics.Win.UltraWinTree
 			get { return this.creationFilter; }
 			set { this.creationFilter = value; this.Invalidate(); }
 		}
-		public ViewStyle ViewStyle { get; set; }
+		private ViewStyle viewStyle;
+		/// <summary>How the nodes are laid out (setting it draws the tree again).</summary>
+		public ViewStyle ViewStyle
+		{
+			get { return this.viewStyle; }
+			set { this.viewStyle = value; this.Invalidate(); }
+		}
 		/// <summary>The pixels each level of nodes is indented by.</summary>
 		public int Indent { get; set; } = NodeIndent;
 		public UltraTreeNodeCell ActiveCell { get; set; }
@@ -779,10 +806,10 @@ namespace Infragistics.Win.UltraWinTree
 			return this.NodeHeight;
 		}
 
-		/// <summary>What the node's label shows: in the free-form view, a node with cell values shows its column set's visible cells (each after its column's caption unless the set's LabelPosition is None, formatted, a value list's text for its value); else its text.</summary>
+		/// <summary>What the node's label shows: in the free-form and Outlook Express views, a node with cell values shows its column set's visible cells (in the free-form view each after its column's caption unless the set's LabelPosition is None; formatted, a value list's text for its value); else its text.</summary>
 		private string GetLabelText(UltraTreeNode node)
 		{
-			UltraTreeColumnSet columnSet = this.ViewStyle == ViewStyle.FreeForm ? node.DisplayColumnSetResolved : null;
+			UltraTreeColumnSet columnSet = this.ViewStyle == ViewStyle.FreeForm || this.ViewStyle == ViewStyle.OutlookExpress ? node.DisplayColumnSetResolved : null;
 			if (columnSet == null)
 				return this.GetDisplayText(node);
 			List<string> parts = new List<string>();
@@ -798,7 +825,7 @@ namespace Infragistics.Win.UltraWinTree
 					: column.ValueList != null ? column.ValueList.GetText(value, ref index) ?? value.ToString()
 					: value is IFormattable && !string.IsNullOrEmpty(column.Format) ? ((IFormattable)value).ToString(column.Format, null)
 					: value.ToString();
-				parts.Add(columnSet.LabelPosition == NodeLayoutLabelPosition.None ? text : (column.Text ?? column.Key) + ": " + text);
+				parts.Add(columnSet.LabelPosition == NodeLayoutLabelPosition.None || this.ViewStyle == ViewStyle.OutlookExpress ? text : (column.Text ?? column.Key) + ": " + text);
 			}
 			return anyValue ? string.Join("   ", parts) : this.GetDisplayText(node);
 		}
@@ -937,7 +964,9 @@ namespace Infragistics.Win.UltraWinTree
 			{
 				List<UltraTreeNode> visible = this.GetVisibleNodes();
 				bool scroll = this.contentHeight > this.ClientSize.Height;
-				int width = Math.Max(0, rect.Width - (scroll ? ScrollBarWidth : 0));
+				// The bar is as wide as the ScrollBarLook says (0: the usual width).
+				int barWidth = this.ScrollBarLook.VerticalScrollBarWidth > 0 ? this.ScrollBarLook.VerticalScrollBarWidth : ScrollBarWidth;
+				int width = Math.Max(0, rect.Width - (scroll ? barWidth : 0));
 				element.ChildElements.Add(new NodeClientAreaUIElement(element) { Rect = new Rectangle(rect.X, rect.Y, width, rect.Height) });
 				if (scroll)
 					element.ChildElements.Add(new VerticalScrollbarUIElement(element) { Rect = new Rectangle(rect.X + width, rect.Y, rect.Width - width, rect.Height) });

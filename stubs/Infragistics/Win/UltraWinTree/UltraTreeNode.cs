@@ -70,6 +70,8 @@ namespace Infragistics.Win.UltraWinTree
 				if (!value && this.expanded && this.Control != null && this.Control.OnBeforeCollapse(this))
 					return;
 				this.expanded = value;
+				if (this.Control != null)
+					this.Control.Invalidate();
 			}
 		}
 		public Rectangle Bounds { get; internal set; }

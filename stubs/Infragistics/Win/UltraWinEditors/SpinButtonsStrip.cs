@@ -1,0 +1,71 @@
+// Stand-in for the vendor control library (not its code): the up/down spin buttons a text editor shows at its left or right edge; a press on the upper arrow steps the editor up, on the lower one down.
+using System;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinEditors
+{
+	internal sealed class SpinButtonsStrip : Control
+	{
+		private readonly Action<int> spin;
+
+		private SpinButtonsStrip(Action<int> spin)
+		{
+			this.spin = spin;
+			this.Width = 16;
+			this.Cursor = Cursors.Default;
+		}
+
+		/// <summary>Shows the owner's spin buttons at its left or right edge, on the right before a space kept there (a drop-down arrow); shown: false takes them away; spin gets +1 or -1.</summary>
+		public static void Show(Control owner, bool shown, bool onLeft, Action<int> spin, int rightReserve = 0)
+		{
+			foreach (Control c in owner.Controls)
+				if (c is SpinButtonsStrip)
+				{
+					owner.Controls.Remove(c);
+					c.Dispose();
+					break;
+				}
+			if (shown && (onLeft || rightReserve == 0))
+				owner.Controls.Add(new SpinButtonsStrip(spin) { Dock = onLeft ? DockStyle.Left : DockStyle.Right });
+			else if (shown)
+				owner.Controls.Add(new SpinButtonsStrip(spin)
+				{
+					Bounds = new System.Drawing.Rectangle(owner.ClientSize.Width - rightReserve - 16, 0, 16, owner.ClientSize.Height),
+					Anchor = AnchorStyles.Top | AnchorStyles.Bottom | AnchorStyles.Right
+				});
+			KeepTextRightOf(owner, shown && onLeft ? 16 : 0);
+		}
+
+		private const System.Reflection.BindingFlags Inner = System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic;
+		private static readonly System.Runtime.CompilerServices.ConditionalWeakTable<Control, object> NaturalMargin = new System.Runtime.CompilerServices.ConditionalWeakTable<Control, object>();
+
+		/// <summary>A text box's text starts right of the buttons on its left (Mono's text box keeps its left margin in its document).</summary>
+		private static void KeepTextRightOf(Control owner, int width)
+		{
+			TextBoxBase box = owner as TextBoxBase;
+			object document = box == null ? null : typeof(TextBoxBase).GetField("document", Inner)?.GetValue(box);
+			System.Reflection.FieldInfo margin = document?.GetType().GetField("left_margin", Inner);
+			System.Reflection.MethodInfo measure = typeof(TextBoxBase).GetMethod("CalculateDocument", Inner, null, Type.EmptyTypes, null);
+			if (margin == null || measure == null)
+				return;
+			int natural = (int)NaturalMargin.GetValue(owner, o => margin.GetValue(document));
+			margin.SetValue(document, natural + width);
+			measure.Invoke(box, null);
+			box.Invalidate();
+		}
+
+		protected override void OnPaint(PaintEventArgs e)
+		{
+			int half = this.Height / 2;
+			ControlPaint.DrawScrollButton(e.Graphics, 0, 0, this.Width, half, ScrollButton.Up, ButtonState.Normal);
+			ControlPaint.DrawScrollButton(e.Graphics, 0, half, this.Width, this.Height - half, ScrollButton.Down, ButtonState.Normal);
+		}
+
+		protected override void OnMouseDown(MouseEventArgs e)
+		{
+			base.OnMouseDown(e);
+			if (e.Button == MouseButtons.Left)
+				this.spin(e.Y < this.Height / 2 ? 1 : -1);
+		}
+	}
+}

@@ -1,0 +1,60 @@
+// Stand-in for the vendor control library (not its code): the grid's vertical scroll bar (the rest of the grid is in UltraGrid.cs).
+// While the lines are higher than the grid, a bar at the right scrolls them; the layout's ScrollBarLook sizes it and the
+// horizontal bar (a width or height of 0 is the system's size), and the grid follows a change of those sizes at once.
+using System;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinGrid
+{
+	public partial class UltraGrid
+	{
+		private VScrollBar vScrollBar;
+		private Infragistics.Win.UltraWinScrollBar.ScrollBarLook hookedScrollBarLook;
+
+		private void UpdateVerticalScrollBar(int linesHeight)
+		{
+			Infragistics.Win.UltraWinScrollBar.ScrollBarLook look = this.displayLayout.ScrollBarLook;
+			if (look != this.hookedScrollBarLook)
+			{
+				if (this.hookedScrollBarLook != null)
+					this.hookedScrollBarLook.Changed -= this.OnScrollBarLookChanged;
+				this.hookedScrollBarLook = look;
+				if (look != null)
+					look.Changed += this.OnScrollBarLookChanged;
+			}
+			if (this.hScrollBar != null)
+				this.hScrollBar.Height = look != null && look.HorizontalScrollBarHeight > 0 ? look.HorizontalScrollBarHeight : SystemInformation.HorizontalScrollBarHeight;
+			bool needed = linesHeight > this.ClientSize.Height;
+			if (needed && this.vScrollBar == null)
+			{
+				this.vScrollBar = new VScrollBar { Dock = DockStyle.Right };
+				this.vScrollBar.ValueChanged += (sender, args) =>
+				{
+					if (this.scrollOffset == this.vScrollBar.Value)
+						return;
+					this.EndCellEdit(true);
+					this.scrollOffset = this.vScrollBar.Value;
+					this.Invalidate();
+				};
+				this.Controls.Add(this.vScrollBar);
+			}
+			if (this.vScrollBar == null)
+				return;
+			this.vScrollBar.Width = look != null && look.VerticalScrollBarWidth > 0 ? look.VerticalScrollBarWidth : SystemInformation.VerticalScrollBarWidth;
+			if (needed)
+			{
+				this.vScrollBar.SmallChange = this.LineHeight;
+				this.vScrollBar.LargeChange = Math.Max(1, this.ClientSize.Height);
+				this.vScrollBar.Maximum = linesHeight - 1;
+				if (this.vScrollBar.Value != this.scrollOffset)
+					this.vScrollBar.Value = Math.Max(0, Math.Min(this.scrollOffset, this.vScrollBar.Maximum));
+			}
+			this.vScrollBar.Visible = needed;
+		}
+
+		private void OnScrollBarLookChanged(object sender, EventArgs e)
+		{
+			this.Invalidate();
+		}
+	}
+}

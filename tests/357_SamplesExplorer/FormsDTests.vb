@@ -1,0 +1,130 @@
+Imports System.Linq
+Imports System.Windows.Forms
+Imports Infragistics.Win.UltraWinGrid
+Imports SamplesExplorer
+Imports Xunit
+
+' Forms whose resources were mended (layout and texts), opened from the explorer's tree.
+Public Class FormsDTests
+
+    Private Shared Iterator Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        For Each c As Control In parent.Controls
+            Yield c
+            For Each child As Control In AllControls(c)
+                Yield child
+            Next
+        Next
+    End Function
+
+    ' Each form shows its real texts, no control of it has zero size, and nothing beside its grid covers the grid.
+    <Theory>
+    <InlineData("RepetitivePaste")>
+    <InlineData("ExcelFiltering")>
+    <InlineData("FilterChangedEvents")>
+    <InlineData("ExtendedMatching")>
+    <InlineData("TextSearch")>
+    <InlineData("RotatedText")>
+    <InlineData("Sort")>
+    <InlineData("SpecialEffects")>
+    <InlineData("Layouts")>
+    <InlineData("ColumnSizing")>
+    <InlineData("CustomDrawing")>
+    <InlineData("ExternalFiltering")>
+    <InlineData("ExcelStyleFiltering")>
+    <InlineData("UltraDataSource1")>
+    <InlineData("UltraDataSource2")>
+    <InlineData("ValueLists")>
+    <InlineData("RowEditTemplate")>
+    <InlineData("UltraDropDown")>
+    Public Sub MendedFormShowsItsTextsAndLayout(ByVal key As String)
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As Form = OpenSample(Of Form)(explorer, key, New List(Of String))
+            Dim placeholders As String() = {"Description", "Disclaimer", "Title", "Important Note", "Formatted Text Editor1"}
+            For Each c As Control In AllControls(form).Where(Function(x) x.Visible)
+                Assert.DoesNotContain(c.Text, placeholders)
+                Assert.True(c.Width > 0 AndAlso c.Height > 0, c.Name)
+            Next
+            For Each grid As UltraGrid In form.Controls.OfType(Of UltraGrid)()
+                For Each other As Control In form.Controls.Cast(Of Control)().Where(Function(x) x IsNot grid AndAlso x.Visible)
+                    Assert.False(other.Bounds.IntersectsWith(grid.Bounds), other.Name & " covers " & grid.Name)
+                Next
+            Next
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' Repetitive Paste: a copied block of cells pasted into a larger selection (Ctrl+C, Ctrl+V) is repeated to fill it.
+    <Fact>
+    Public Sub RepetitivePaste_CopiedBlockFillsALargerSelection()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmRepetitivePaste = OpenSample(Of frmRepetitivePaste)(explorer, "RepetitivePaste", New List(Of String))
+            Dim g As UltraGrid = Field(Of UltraGrid)(form, "gridData")
+            g.ActiveCell = g.Rows(0).Cells(0)
+            For Each r As Integer In {0, 1}
+                For Each c As Integer In {0, 1}
+                    g.Selected.Cells.Add(g.Rows(r).Cells(c))
+                Next
+            Next
+            Invoke(g, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.C))
+            g.Selected.Cells.Clear()
+            For r As Integer = 3 To 8
+                For c As Integer = 0 To 3
+                    g.Selected.Cells.Add(g.Rows(r).Cells(c))
+                Next
+            Next
+            Invoke(g, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.V))
+            For r As Integer = 3 To 8
+                For c As Integer = 0 To 3
+                    Assert.Equal(g.Rows((r - 3) Mod 2).Cells(c Mod 2).Text, g.Rows(r).Cells(c).Text)
+                Next
+            Next
+            Assert.Equal("", g.Rows(3).Cells(4).Text)
+            Assert.Equal("", g.Rows(9).Cells(0).Text)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' Text Search: the header menu has its items, and Find moves to the next row whose cell holds the text.
+    <Fact>
+    Public Sub TextSearch_FindMovesToTheNextMatchingRow()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmTextSearch = OpenSample(Of frmTextSearch)(explorer, "TextSearch", New List(Of String))
+            Dim menu As ContextMenu = Field(Of ContextMenu)(form, "mnuContext")
+            Assert.Equal({"Sort Ascending", "Sort Descending", "Remove Sort", "Find..."}, menu.MenuItems.Cast(Of MenuItem)().Select(Function(m) m.Text).ToArray())
+            Dim g As UltraGrid = Field(Of UltraGrid)(form, "gridSearch")
+            g.ActiveRow = g.Rows(0)
+            form.SearchInfo.searchString = "Harris"
+            form.SearchInfo.lookIn = "LastName"
+            form.Search()
+            Assert.Equal(1, g.ActiveRow.Index)
+            form.Search()
+            Assert.Equal(3, g.ActiveRow.Index)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' Saving and Loading Layouts: the two grids sit side by side below the buttons, and Swap trades their layouts.
+    <Fact>
+    Public Sub Layouts_SwapTradesTheLayoutsOfTheGridsSideBySide()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmLayouts = OpenSample(Of frmLayouts)(explorer, "Layouts", New List(Of String))
+            Dim one As UltraGrid = Field(Of UltraGrid)(form, "gridOne")
+            Dim two As UltraGrid = Field(Of UltraGrid)(form, "gridTwo")
+            Assert.True(one.Top > Field(Of Panel)(form, "Panel1").Bottom AndAlso two.Left >= one.Right)
+            Dim oneStyle As RowConnectorStyle = one.DisplayLayout.RowConnectorStyle
+            Assert.NotEqual(oneStyle, two.DisplayLayout.RowConnectorStyle)
+            Field(Of Button)(form, "cmdSwap").PerformClick()
+            Assert.Equal(oneStyle, two.DisplayLayout.RowConnectorStyle)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+End Class
