@@ -93,4 +93,19 @@ Public Class Form1Tests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub UpKey_SpinsTheDateEditorByTheChosenStep_AndWrapsAtItsLimits()
+        Run(Sub(form)
+                Member(Of UltraComboEditor)(form, "cboIncrementUltraDateTimeEditor").Text = "Week"
+                Dim editor = Member(Of UltraDateTimeEditor)(form, "ultraDateTimeEditor1")
+                Press(editor, Keys.Up)
+                Assert.Equal(New Date(1990, 6, 1), editor.Value)
+                Press(editor, Keys.Up)
+                Assert.Equal(New Date(1990, 6, 8), editor.Value)
+                Press(editor, Keys.Down)
+                Press(editor, Keys.Down)
+                Assert.Equal(New Date(2010, 8, 15), editor.Value)
+            End Sub)
+    End Sub
+
 End Class

@@ -73,4 +73,35 @@ Public Class SpinButtonAccelerationTests
         End Try
     End Sub
 
+    ' Holds the calendar combo's upper spin button for 800 ms and gives the number of days it stepped.
+    Private Shared Function DaysStepped(calendar As UltraCalendarCombo) As Integer
+        Dim strip = calendar.Controls.Cast(Of Control)().Single(Function(c) c.GetType().Name = "SpinButtonsStrip")
+        Dim start = CDate(calendar.Value)
+        Dim raise = Sub(name As String) strip.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(strip, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)})
+        raise("OnMouseDown")
+        Dim watch = Diagnostics.Stopwatch.StartNew()
+        While watch.ElapsedMilliseconds < 800
+            Application.DoEvents()
+            Threading.Thread.Sleep(5)
+        End While
+        raise("OnMouseUp")
+        Return CInt((CDate(calendar.Value) - start).TotalDays)
+    End Function
+
+    <Fact>
+    Public Sub HoldingASpinButton_Repeats_AndFasterWithAccelerationEnabled()
+        Dim form As New Global.SpinButtonAcceleration.SpinButtonAcceleration()
+        Try
+            form.Show()
+            Dim calendar = Find(Of UltraCalendarCombo)(form, "ultraCalendarCombo1")
+            Dim fast = DaysStepped(calendar)
+            Find(Of UltraOptionSet)(form, "osSpinButtonAcceleration").CheckedIndex = 1
+            Dim slow = DaysStepped(calendar)
+            Assert.InRange(slow, 3, 6)
+            Assert.True(fast > slow + 5, fast & " vs " & slow)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

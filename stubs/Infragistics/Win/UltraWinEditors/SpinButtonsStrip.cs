@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): the up/down spin buttons a text editor shows at its left or right edge; a press on the upper arrow steps the editor up, on the lower one down.
+// Stand-in for the vendor control library (not its code): the up/down spin buttons a text editor shows at its left or right edge; a press on the upper arrow steps the editor up, on the lower one down, and holding it repeats the step (faster past the acceleration threshold when the owner's interval settings enable acceleration).
 using System;
 using System.Windows.Forms;
 
@@ -7,16 +7,25 @@ namespace Infragistics.Win.UltraWinEditors
 	internal sealed class SpinButtonsStrip : Control
 	{
 		private readonly Action<int> spin;
+		private readonly Infragistics.Win.SpinButtonIntervalSettings settings;
+		private readonly Timer repeat = new Timer();
+		private int direction;
+		private DateTime heldSince;
 
-		private SpinButtonsStrip(Action<int> spin)
+		/// <summary>Milliseconds held before the step repeats, between repeats, and between repeats once accelerated.</summary>
+		internal const int InitialDelay = 400, RepeatInterval = 100, AcceleratedInterval = 20;
+
+		private SpinButtonsStrip(Action<int> spin, Infragistics.Win.SpinButtonIntervalSettings settings)
 		{
 			this.spin = spin;
+			this.settings = settings;
+			this.repeat.Tick += this.Repeat;
 			this.Width = 16;
 			this.Cursor = Cursors.Default;
 		}
 
-		/// <summary>Shows the owner's spin buttons at its left or right edge, on the right before a space kept there (a drop-down arrow); shown: false takes them away; spin gets +1 or -1.</summary>
-		public static void Show(Control owner, bool shown, bool onLeft, Action<int> spin, int rightReserve = 0)
+		/// <summary>Shows the owner's spin buttons at its left or right edge, on the right before a space kept there (a drop-down arrow); shown: false takes them away; spin gets +1 or -1; settings (may be null) say whether holding a button speeds up.</summary>
+		public static void Show(Control owner, bool shown, bool onLeft, Action<int> spin, int rightReserve = 0, Infragistics.Win.SpinButtonIntervalSettings settings = null)
 		{
 			foreach (Control c in owner.Controls)
 				if (c is SpinButtonsStrip)
@@ -26,9 +35,9 @@ namespace Infragistics.Win.UltraWinEditors
 					break;
 				}
 			if (shown && (onLeft || rightReserve == 0))
-				owner.Controls.Add(new SpinButtonsStrip(spin) { Dock = onLeft ? DockStyle.Left : DockStyle.Right });
+				owner.Controls.Add(new SpinButtonsStrip(spin, settings) { Dock = onLeft ? DockStyle.Left : DockStyle.Right });
 			else if (shown)
-				owner.Controls.Add(new SpinButtonsStrip(spin)
+				owner.Controls.Add(new SpinButtonsStrip(spin, settings)
 				{
 					Bounds = new System.Drawing.Rectangle(owner.ClientSize.Width - rightReserve - 16, 0, 16, owner.ClientSize.Height),
 					Anchor = AnchorStyles.Top | AnchorStyles.Bottom | AnchorStyles.Right
@@ -64,8 +73,34 @@ namespace Infragistics.Win.UltraWinEditors
 		protected override void OnMouseDown(MouseEventArgs e)
 		{
 			base.OnMouseDown(e);
-			if (e.Button == MouseButtons.Left)
-				this.spin(e.Y < this.Height / 2 ? 1 : -1);
+			if (e.Button != MouseButtons.Left)
+				return;
+			this.direction = e.Y < this.Height / 2 ? 1 : -1;
+			this.heldSince = DateTime.Now;
+			this.spin(this.direction);
+			this.repeat.Interval = InitialDelay;
+			this.repeat.Start();
+		}
+
+		/// <summary>While the button is held the step repeats; after AccelerationThreshold milliseconds held (with acceleration on) faster.</summary>
+		private void Repeat(object sender, EventArgs e)
+		{
+			bool fast = this.settings != null && this.settings.AccelerationEnabled && (DateTime.Now - this.heldSince).TotalMilliseconds >= this.settings.AccelerationThreshold;
+			this.repeat.Interval = fast ? AcceleratedInterval : RepeatInterval;
+			this.spin(this.direction);
+		}
+
+		protected override void OnMouseUp(MouseEventArgs e)
+		{
+			base.OnMouseUp(e);
+			this.repeat.Stop();
+		}
+
+		protected override void Dispose(bool disposing)
+		{
+			if (disposing)
+				this.repeat.Dispose();
+			base.Dispose(disposing);
 		}
 	}
 }

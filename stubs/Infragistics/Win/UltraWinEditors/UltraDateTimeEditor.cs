@@ -69,6 +69,7 @@ namespace Infragistics.Win.UltraWinEditors
 		{
 			int left, right;
 			EditorButtonStrip.Taken(this, out left, out right);
+			left += this.spinLeft;
 			if (left == 0 && !this.isNull)
 			{
 				base.OnPaint(e);
@@ -100,6 +101,7 @@ namespace Infragistics.Win.UltraWinEditors
 		{
 			int left, right;
 			EditorButtonStrip.Taken(this, out left, out right);
+			left += this.spinLeft;
 			bool onArrow = e.X >= this.ClientSize.Width - SystemInformation.VerticalScrollBarWidth - 2;
 			if (onArrow && e.Button == MouseButtons.Left && !this.DropDown())
 				return;
@@ -115,8 +117,65 @@ namespace Infragistics.Win.UltraWinEditors
 		}
 
 		public Infragistics.Win.UltraWinMaskedEdit.MaskMode MaskDisplayMode { get; set; }
-		public ButtonDisplayStyle SpinButtonDisplayStyle { get; set; }
-		public ButtonAlignment SpinButtonAlignment { get; set; }
+		private ButtonDisplayStyle spinButtonDisplayStyle;
+		private ButtonAlignment spinButtonAlignment;
+
+		/// <summary>Whether spin buttons show (on the right before the drop-down arrow, or at the left edge).</summary>
+		public ButtonDisplayStyle SpinButtonDisplayStyle
+		{
+			get { return this.spinButtonDisplayStyle; }
+			set { this.spinButtonDisplayStyle = value; this.ShowSpinButtons(); }
+		}
+
+		public ButtonAlignment SpinButtonAlignment
+		{
+			get { return this.spinButtonAlignment; }
+			set { this.spinButtonAlignment = value; this.ShowSpinButtons(); }
+		}
+
+		private int spinLeft;
+
+		/// <summary>Spin buttons on the left take their width from the face, like left editor buttons.</summary>
+		private void ShowSpinButtons()
+		{
+			this.spinLeft = this.spinButtonDisplayStyle != ButtonDisplayStyle.Never && this.spinButtonAlignment == ButtonAlignment.Left ? 16 : 0;
+			this.Invalidate();
+			SpinButtonsStrip.Show(this, this.spinButtonDisplayStyle != ButtonDisplayStyle.Never, this.spinButtonAlignment == ButtonAlignment.Left, this.Spin, SystemInformation.VerticalScrollBarWidth + 2);
+		}
+
+		/// <summary>One spin step (direction +1 or -1) by SpinIncrement (a day while unset); past MaxDate it goes on from MinDate with SpinWrap, else stops there, and the same below MinDate.</summary>
+		internal void Spin(int direction)
+		{
+			DateTimeIncrement i = this.SpinIncrement ?? new DateTimeIncrement(0, 0, 1, 0, 0, 0, 0);
+			DateTime date = base.Value;
+			try
+			{
+				date = date.AddYears(direction * i.Years).AddMonths(direction * i.Months).AddDays(direction * i.Days).AddHours(direction * i.Hours)
+					.AddMinutes(direction * i.Minutes).AddSeconds(direction * i.Seconds).AddMilliseconds(direction * i.Milliseconds);
+			}
+			catch (ArgumentOutOfRangeException)
+			{
+				date = direction > 0 ? DateTime.MaxValue : DateTime.MinValue;
+			}
+			if (date > this.MaxDate)
+				date = this.SpinWrap ? this.MinDate : this.MaxDate;
+			else if (date < this.MinDate)
+				date = this.SpinWrap ? this.MaxDate : this.MinDate;
+			this.Value = date;
+		}
+
+		/// <summary>The Up and Down keys spin the date like the spin buttons.</summary>
+		protected override void OnKeyDown(KeyEventArgs e)
+		{
+			if (e.KeyCode == Keys.Up || e.KeyCode == Keys.Down)
+			{
+				this.Spin(e.KeyCode == Keys.Up ? 1 : -1);
+				e.Handled = true;
+				return;
+			}
+			base.OnKeyDown(e);
+		}
+
 		public bool SpinWrap { get; set; }
 		public ButtonDisplayStyle DropDownButtonDisplayStyle { get; set; }
 		public Infragistics.Win.DropDownStyle DropDownStyle { get; set; }

@@ -58,17 +58,35 @@ namespace Infragistics.Win.UltraWinEditors
 			}
 		}
 
+		private DateTime heldSince, lastSpin;
+
+		/// <summary>
+		/// The steps one spin takes: 1, or AcceleratedSteps while a spin button has been held (the up-down repeats the spin) for
+		/// SpinButtonIntervalSettings.AccelerationThreshold milliseconds with acceleration enabled.
+		/// </summary>
+		private int SpinSteps()
+		{
+			DateTime now = DateTime.Now;
+			bool held = Control.MouseButtons == MouseButtons.Left && (now - this.lastSpin).TotalMilliseconds < 600;
+			if (!held)
+				this.heldSince = now;
+			this.lastSpin = now;
+			return held && this.SpinButtonIntervalSettings.AccelerationEnabled && (now - this.heldSince).TotalMilliseconds >= this.SpinButtonIntervalSettings.AccelerationThreshold ? AcceleratedSteps : 1;
+		}
+
+		private const int AcceleratedSteps = 5;
+
 		/// <summary>A spin step up: past MaxValue it wraps to MinValue with SpinWrap, else stops at MaxValue.</summary>
 		public override void UpButton()
 		{
-			decimal next = base.Value + this.Increment;
+			decimal next = base.Value + this.Increment * this.SpinSteps();
 			base.Value = next <= this.maxValue ? next : this.SpinWrap ? this.minValue : this.maxValue;
 		}
 
 		/// <summary>A spin step down: below MinValue it wraps to MaxValue with SpinWrap, else stops at MinValue.</summary>
 		public override void DownButton()
 		{
-			decimal next = base.Value - this.Increment;
+			decimal next = base.Value - this.Increment * this.SpinSteps();
 			base.Value = next >= this.minValue ? next : this.SpinWrap ? this.maxValue : this.minValue;
 		}
 		public string MaskInput { get; set; }

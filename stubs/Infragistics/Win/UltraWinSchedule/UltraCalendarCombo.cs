@@ -29,7 +29,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			set
 			{
 				this.spinButtonsVisible = value;
-				Infragistics.Win.UltraWinEditors.SpinButtonsStrip.Show(this, value, false, this.Spin, SystemInformation.VerticalScrollBarWidth + 2);
+				Infragistics.Win.UltraWinEditors.SpinButtonsStrip.Show(this, value, false, this.Spin, SystemInformation.VerticalScrollBarWidth + 2, this.SpinButtonIntervalSettings);
 			}
 		}
 
