@@ -149,6 +149,18 @@ namespace SamplesBrowser.Tests
 			});
 		}
 
+		/// <summary>
+		/// The browser's start reads every project the real solutions under Samples/ list; one it
+		/// can't read (no Debug or Release OutputPath) stops the start. 012's MainDialog is listed.
+		/// </summary>
+		[Fact]
+		public void RealSolutionsListProjectsTheBrowserCanRead()
+		{
+			string samples = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(typeof(BrowserTests).Assembly.Location), "..", "..", "..", "Samples"));
+			var projects = Utilities.GetSampleProjects(samples);
+			Assert.Contains(projects, p => p.AssemblyFile.Name == "012_MainDialog.exe");
+		}
+
 		[Fact]
 		public void ShowcaseTilesAreGroupedByCategory()
 		{

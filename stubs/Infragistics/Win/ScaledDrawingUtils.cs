@@ -58,10 +58,11 @@ namespace Infragistics.Win
 			rect = Rectangle.FromLTRB(Math.Min(p1.X, p2.X), Math.Min(p1.Y, p2.Y), Math.Max(p1.X, p2.X), Math.Max(p1.Y, p2.Y));
 		}
 
-		/// <summary>Points at 96 dots an inch: three quarters of the pixel height.</summary>
+		/// <summary>The size in points at which a line of the glyph font (Arial, as the callers draw with) is the pixel height at 96 dots an inch.</summary>
 		public static float GetFontSizeInPointsToFitHeightInPixels(int pixels)
 		{
-			return Math.Max(1, pixels) * 72f / 96f;
+			using (Font font = new Font("Arial", 72f))
+				return Math.Max(1, pixels) * 72f / font.GetHeight(96f);
 		}
 	}
 }
