@@ -61,6 +61,7 @@ namespace ChartSamplesExplorerCS
             this.ultraTabbedMdiManager1 = new UltraTabbedMdiManager(this.components);
             this.ultraToolbarsManager1 = new UltraToolbarsManager(this.components);
             this.toolbarsDockAreaTop = new UltraToolbarsDockArea();
+            ((System.ComponentModel.ISupportInitialize)this.ultraDockManager1).BeginInit();
             this.SuspendLayout();
             //
             // ultraExplorerBar1
@@ -138,6 +139,7 @@ namespace ChartSamplesExplorerCS
             this.Text = "Chart Samples Explorer";
             this.WindowState = FormWindowState.Maximized;
             this.Load += new EventHandler(this.SamplesExplorerMain_Load);
+            ((System.ComponentModel.ISupportInitialize)this.ultraDockManager1).EndInit();
             this.ResumeLayout(false);
         }
 

@@ -47,10 +47,14 @@ Public Class CustomColorNodeTextDrawFilter
         Dim element As TextUIElement = DirectCast(drawParams.Element, TextUIElement)
         Dim x As Integer = drawParams.ElementDrawingRect.Left
         Dim font As Font = If(element.Control IsNot Nothing, element.Control.Font, SystemFonts.DefaultFont)
+        ' Measured with the separator's trailing space, so the next part starts after it.
+        Dim format As New StringFormat(StringFormat.GenericTypographic)
+        format.FormatFlags = format.FormatFlags Or StringFormatFlags.MeasureTrailingSpaces
         For Each part In GetColoredParts(element.Text)
-            Dim size As Size = TextRenderer.MeasureText(drawParams.Graphics, part.Key, font, Size.Empty, TextFormatFlags.NoPadding)
-            TextRenderer.DrawText(drawParams.Graphics, part.Key, font, New Point(x, drawParams.ElementDrawingRect.Top), part.Value, TextFormatFlags.NoPadding)
-            x += size.Width
+            Using brush As New SolidBrush(part.Value)
+                drawParams.Graphics.DrawString(part.Key, font, brush, x, drawParams.ElementDrawingRect.Top + 1, format)
+            End Using
+            x += CInt(Math.Ceiling(drawParams.Graphics.MeasureString(part.Key, font, PointF.Empty, format).Width))
         Next
         Return True
     End Function

@@ -101,7 +101,7 @@ Public Class frmAlphaBlend
 
 			' An empty graphics path means no background picture is loaded.
 			If s.Length > 0 Then
-				.Appearance.ImageBackground = System.Drawing.Image.FromFile(s & "\Backgrounds\nasa_eagle_wide.jpg")
+				.Appearance.ImageBackground = System.Drawing.Image.FromFile(s & "/Backgrounds/nasa_eagle_wide.jpg")
 				.Appearance.ImageBackgroundStyle = Infragistics.Win.ImageBackgroundStyle.Stretched
 			Else
 				'	eliminate the picture background if files are not accessible 

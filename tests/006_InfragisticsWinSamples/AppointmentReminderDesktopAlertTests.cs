@@ -14,7 +14,7 @@ namespace InfragisticsWinSamples006.Tests
 {
     /// <summary>
     /// The desktop alert raises its button, link and drop-down events from clicks in its windows; the tests raise
-    /// them the same way (the stand-in draws no window).
+    /// them the same way.
     /// </summary>
     public class AppointmentReminderDesktopAlertTests : IDisposable
     {
@@ -61,6 +61,21 @@ namespace InfragisticsWinSamples006.Tests
             Assert.Equal(new Size(32, 32), alert.ImageSize);
             // Only Bill has an appointment, so Ted's helper shows nothing.
             Assert.Equal(1, this.form.Components.Components.OfType<UltraDesktopAlert>().Sum(a => OpenWindows(a).Count));
+        }
+
+        [Fact]
+        public void ReminderWindow_ShowsCaptionAndText_AndAClickOnAButtonActsAndClosesIt()
+        {
+            UltraDesktopAlert alert = this.AlertOf("Bill");
+            UltraDesktopAlertWindowInfo info = OpenWindows(alert).Single();
+            Form window = (Form)info.DesktopAlertWindow;
+            Assert.True(window.Visible);
+            Assert.Contains(window.Controls.OfType<Label>(), l => l.Text == "Bill S. Preston, Esq.");
+            Assert.Contains(window.Controls.OfType<Label>(), l => l.Text.StartsWith("Bill's Most Excellent Appointment") && l.Text.Contains("San Dimas Battle of the Bands"));
+            window.Controls.OfType<Button>().Single(b => b.Text == "locked").PerformClick();
+            Assert.True(((Appointment)info.Data).Locked);
+            Assert.False(alert.IsOpen(info));
+            Assert.True(window.IsDisposed);
         }
 
         [Fact]

@@ -208,8 +208,10 @@ namespace AppointmentDialog2007CS.Tests
                 RecurrenceDialog2007 recurrenceDialog = Application.OpenForms.OfType<RecurrenceDialog2007>().FirstOrDefault();
                 if (recurrenceDialog == null)
                     return;
-                recurrenceDialog.Controls.OfType<TextBox>().Single().Text = "Every Monday";
-                recurrenceDialog.Controls.OfType<FlowLayoutPanel>().Single().Controls.OfType<Button>().First(b => b.Text == "OK").PerformClick();
+                ((RadioButton)recurrenceDialog.Controls.Find("weekly", true).Single()).Checked = true;
+                foreach (string day in Enum.GetNames(typeof(System.DayOfWeek)))
+                    ((CheckBox)recurrenceDialog.Controls.Find(day, true).Single()).Checked = day == "Monday";
+                ((Button)recurrenceDialog.Controls.Find("OK", true).Single()).PerformClick();
             };
             closer.Start();
             try
@@ -221,9 +223,9 @@ namespace AppointmentDialog2007CS.Tests
                 closer.Dispose();
             }
 
-            Assert.Equal("Every Monday", dialog.Recurrence.Description);
+            Assert.StartsWith("Occurs every Monday", dialog.Recurrence.Description);
             Click(dialog, "Event_Actions_Save");
-            Assert.Equal("Every Monday", this.appointment.Recurrence.Description);
+            Assert.Equal(RecurrencePatternDaysOfWeek.Monday, this.appointment.Recurrence.PatternDaysOfWeek);
         }
 
         [Fact]
@@ -235,6 +237,31 @@ namespace AppointmentDialog2007CS.Tests
 
             Assert.Empty(this.calendar.Appointments);
             Assert.True(dialog.IsDisposed);
+        }
+
+        [Fact]
+        public void TypingAStartTimeNotInTheList_MovesTheEndAfterIt_AndSaveKeepsBoth()
+        {
+            AppointmentDialog2007 dialog = this.Open();
+            string format = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortTimePattern.Replace("ss", "");
+
+            Find<UltraComboEditor>(dialog, "cboStartTime").Text = DateTime.Today.AddHours(10.25).ToString(format);
+            Assert.Equal(DateTime.Today.AddHours(10.75).ToString(format), Find<UltraComboEditor>(dialog, "cboEndTime").Text);
+
+            Click(dialog, "Event_Actions_Save");
+            Assert.Equal(DateTime.Today.AddHours(10.25), this.appointment.StartDateTime);
+            Assert.Equal(DateTime.Today.AddHours(10.75), this.appointment.EndDateTime);
+        }
+
+        [Fact]
+        public void ALocationTypedAndSaved_ShowsAgainWhenTheAppointmentIsOpened()
+        {
+            AppointmentDialog2007 dialog = this.Open();
+            string place = "Hall " + Guid.NewGuid().ToString("N");
+            Find<UltraComboEditor>(dialog, "cboLocation").Text = place;
+            Click(dialog, "Event_Actions_Save");
+
+            Assert.Equal(place, Find<UltraComboEditor>(this.Open(), "cboLocation").Text);
         }
 
         [Fact]
@@ -280,6 +307,30 @@ namespace AppointmentDialog2007CS.Tests
 
             Assert.True(validating.Cancel);
             Assert.Equal("Appointment", warning);
+        }
+
+        [Fact]
+        public void OptionsGroup_CollapsedInTheNarrowDialog_DropsItsToolsDown()
+        {
+            AppointmentDialog2007 dialog = this.Open();
+            Application.DoEvents();
+            ToolStripItem options = Strips(dialog).SelectMany(s => s.Items.Cast<ToolStripItem>()).Single(i => i.Text == "Options \u25BE");
+            Assert.True(options.Owner.Parent.Visible);
+            StateButtonTool tool = (StateButtonTool)Toolbars(dialog).Tools["Event_Options_TimeZones"];
+            bool wasChecked = tool.Checked;
+            options.PerformClick();
+            // The drop-down holds the group's tools; Time Zones clicked there closes it and is clicked.
+            ToolStripItem timeZones = (ToolStripItem)typeof(ToolBase).GetProperty("ShownItem", Instance).GetValue(tool);
+            ToolStripDropDown dropDown = (ToolStripDropDown)timeZones.Owner.Parent.Parent;
+            Assert.True(dropDown.Visible);
+            timeZones.PerformClick();
+            Assert.False(dropDown.Visible);
+            Assert.NotEqual(wasChecked, tool.Checked);
+        }
+
+        private static ToolStrip[] Strips(Control root)
+        {
+            return root.Controls.Cast<Control>().SelectMany(c => c is ToolStrip ? new[] { (ToolStrip)c } : Strips(c)).ToArray();
         }
     }
 }

@@ -39,4 +39,32 @@ Public Class SampleFormTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AxisLabelBoxes_HideTheirAxisLabels()
+        Dim form As New SampleForm()
+        Try
+            form.Show()
+            Dim chart = FindChart(form)
+            DirectCast(form.Controls.Find("chkYAxisLabels", True).Single(), UltraCheckEditor).Checked = False
+            Assert.False(chart.Axes(1).LabelsVisible)
+            Assert.True(chart.Axes(0).LabelsVisible)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LabelColorPicker_ColoursTheXLabels()
+        Dim form As New SampleForm()
+        Try
+            form.Show()
+            Dim chart = FindChart(form)
+            DirectCast(form.Controls.Find("clrXForeground", True).Single(), UltraColorPicker).Value = Color.Red
+            Assert.Equal(Color.Red, DirectCast(chart.Axes(0).LabelTextColor, SolidColorBrush).Color)
+            Assert.Null(chart.Axes(1).LabelTextColor)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -49,6 +49,29 @@ namespace ChartSamplesExplorerCS.Tests
         }
 
         [Fact]
+        public void TheCatalogueShows_AndTheSampleANodeOpensIsTheSelectedTab()
+        {
+            SamplesExplorerMain main = Show(new SamplesExplorerMain());
+            try
+            {
+                var tree = Tree(main);
+                Assert.True(tree.Visible);
+                tree.GetNodeByKey("2DGanttGallery").Selected = true;
+                Application.DoEvents();
+                TwoDGanttGallery gantt = Child<TwoDGanttGallery>(main);
+                Control strip = main.Controls.Cast<Control>().Single(c => c.GetType().Name == "MdiTabGroupStrip");
+                Assert.Same(gantt, main.ActiveMdiChild);
+                Assert.Equal(FormBorderStyle.None, gantt.FormBorderStyle);
+                Assert.Equal(strip.Width, gantt.Width);
+                Assert.Equal(strip.Height, gantt.Top);
+            }
+            finally
+            {
+                Close(main);
+            }
+        }
+
+        [Fact]
         public void FileExit_ClosesTheExplorer()
         {
             SamplesExplorerMain main = Show(new SamplesExplorerMain());

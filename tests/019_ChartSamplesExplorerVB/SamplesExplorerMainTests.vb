@@ -21,6 +21,23 @@ Public Class SamplesExplorerMainTests
     End Sub
 
     <Fact>
+    Public Sub SelectingASampleNode_ShowsItAsTheSelectedTab()
+        Dim main As SamplesExplorerMain = Show(New SamplesExplorerMain())
+        Try
+            Tree(main).GetNodeByKey("RadarChart").Selected = True
+            Application.DoEvents()
+            Dim radar = Child(Of Radar)(main)
+            Dim strip = main.Controls.Cast(Of Control)().Single(Function(c) c.GetType().Name = "MdiTabGroupStrip")
+            Assert.Same(radar, main.ActiveMdiChild)
+            Assert.Equal(FormBorderStyle.None, radar.FormBorderStyle)
+            Assert.Equal(strip.Width, radar.Width)
+            Assert.Equal(strip.Height, radar.Top)
+        Finally
+            Close(main)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SelectingASampleNode_OpensTheSampleOnce()
         Dim main As SamplesExplorerMain = Show(New SamplesExplorerMain())
         Try

@@ -113,6 +113,20 @@ namespace InfragisticsWinSamples020.Tests
         }
 
         [Fact]
+        public void CheckBoxGlyphs_AreRoyalBlueSquares()
+        {
+            Assert.Equal(Color.RoyalBlue, new CheckBoxGlyphSettings().BaseColor);
+            UltraCheckEditor check = this.Find<UltraCheckEditor>("ultraCheckEditor1");
+            using (Bitmap bitmap = new Bitmap(check.Width, check.Height))
+            {
+                check.DrawToBitmap(bitmap, new Rectangle(Point.Empty, check.Size));
+                // The glyph's top left corner, which a square's border covers and a circle's doesn't.
+                Color corner = bitmap.GetPixel(1, (check.Height - 13) / 2);
+                Assert.True(corner.B > corner.R + 60 && corner.B > corner.G + 40, corner.ToString());
+            }
+        }
+
+        [Fact]
         public void BaseColor_DefaultsToSeaGreen_AndSizeTo13()
         {
             RadioButtonGlyphSettings settings = new RadioButtonGlyphSettings();

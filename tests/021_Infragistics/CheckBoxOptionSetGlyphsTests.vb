@@ -83,4 +83,25 @@ Public Class CheckBoxOptionSetGlyphsTests
         Assert.NotSame(before, Find(Of UltraOptionSet)("ultraOptionSet1").GlyphInfo)
     End Sub
 
+    <Fact>
+    Public Sub EditedCustomGlyphs_AreDrawnInTheirColour()
+        DirectCast(Find(Of PropertyGrid)("propGridCheckBox").SelectedObject, CheckBoxGlyphSettings).BaseColor = Color.Red
+        DirectCast(Find(Of PropertyGrid)("propGridOptionSet").SelectedObject, RadioButtonGlyphSettings).BaseColor = Color.Blue
+        Assert.True(Shows(Find(Of UltraCheckEditor)("chk1"), Function(c) c.R > 200 AndAlso c.G < 60 AndAlso c.B < 60))
+        Assert.True(Shows(Find(Of UltraOptionSet)("ultraOptionSet1"), Function(c) c.B > 200 AndAlso c.R < 60 AndAlso c.G < 60))
+    End Sub
+
+    ' Whether the control, as it paints itself, shows a pixel of the colour.
+    Private Shared Function Shows(control As Control, colour As Func(Of Color, Boolean)) As Boolean
+        Using bitmap As New Bitmap(control.Width, control.Height)
+            control.DrawToBitmap(bitmap, New Rectangle(Point.Empty, control.Size))
+            For x = 0 To bitmap.Width - 1
+                For y = 0 To bitmap.Height - 1
+                    If colour(bitmap.GetPixel(x, y)) Then Return True
+                Next
+            Next
+        End Using
+        Return False
+    End Function
+
 End Class

@@ -66,14 +66,18 @@ namespace ColumnSizing.Tests
             UltraGridColumn column = this.Grid.DisplayLayout.Bands[0].Columns["CategoryName"];
             Rectangle header = column.Header.GetUIElement().Rect;
             Point edge = new Point(header.Right, header.Top + header.Height / 2);
+            UltraGridColumn description = this.Grid.DisplayLayout.Bands[0].Columns["Description"];
+            int descriptionWidth = description.Width;
 
             this.MoveTo(edge);
             Raise(this.Grid, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, edge.X, edge.Y, 0));
             this.MoveTo(new Point(edge.X + 25, edge.Y));
-            Assert.Equal(125, column.Width);
-            this.MoveTo(new Point(edge.X - 150, edge.Y));
+            Assert.Equal(header.Width + 25, column.Width);
+            Assert.Equal(header.Width + 25, column.Header.GetUIElement().Rect.Width);
+            Assert.Equal(descriptionWidth, description.Width);
+            this.MoveTo(new Point(edge.X - header.Width - 30, edge.Y));
             Assert.Equal(1, column.Width);
-            Raise(this.Grid, "OnMouseUp", new MouseEventArgs(MouseButtons.Left, 1, edge.X - 150, edge.Y, 0));
+            Raise(this.Grid, "OnMouseUp", new MouseEventArgs(MouseButtons.Left, 1, edge.X - header.Width - 30, edge.Y, 0));
 
             this.MoveTo(new Point(edge.X + 40, edge.Y));
             Assert.Equal(1, column.Width);
@@ -89,7 +93,7 @@ namespace ColumnSizing.Tests
             this.MoveTo(inside);
             Raise(this.Grid, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, inside.X, inside.Y, 0));
             this.MoveTo(new Point(inside.X + 30, inside.Y));
-            Assert.Equal(100, column.Width);
+            Assert.Equal(header.Width, column.Width);
         }
 
         [Fact]
@@ -124,13 +128,15 @@ namespace ColumnSizing.Tests
             check.Checked = true;
             Assert.Equal(AllowColSizing.Default, this.Grid.DisplayLayout.Override.AllowColSizing);
 
+            // The grid sizes the column itself: the drag goes by the mouse's place in the grid.
             UltraGridColumn column = this.Grid.DisplayLayout.Bands[0].Columns["CategoryName"];
             Rectangle header = column.Header.GetUIElement().Rect;
             Point edge = new Point(header.Right, header.Top + header.Height / 2);
-            this.MoveTo(edge);
             Raise(this.Grid, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, edge.X, edge.Y, 0));
-            this.MoveTo(new Point(edge.X + 25, edge.Y));
-            Assert.Equal(100, column.Width);
+            Raise(this.Grid, "OnMouseMove", new MouseEventArgs(MouseButtons.Left, 0, edge.X - 40, edge.Y, 0));
+            Raise(this.Grid, "OnMouseUp", new MouseEventArgs(MouseButtons.Left, 1, edge.X - 40, edge.Y, 0));
+            Assert.Equal(header.Width - 40, column.Width);
+            Assert.Equal(header.Right - 40, column.Header.GetUIElement().Rect.Right);
 
             check.Checked = false;
             Assert.Equal(AllowColSizing.None, this.Grid.DisplayLayout.Override.AllowColSizing);
@@ -145,6 +151,8 @@ namespace ColumnSizing.Tests
 
             check.Checked = true;
             Assert.Equal(AutoFitStyle.ResizeAllColumns, this.Grid.DisplayLayout.AutoFitStyle);
+            // The columns now fill the grid's width.
+            Assert.InRange(this.Grid.DisplayLayout.Bands[0].Columns["Description"].Header.GetUIElement().Rect.Right, this.Grid.ClientSize.Width - 4, this.Grid.ClientSize.Width);
 
             column.Width = 60;
             check.Checked = false;

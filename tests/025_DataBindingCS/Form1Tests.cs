@@ -116,6 +116,25 @@ namespace DataBindingCS.Tests
         }
 
         [Fact]
+        public void DownFromTheLastAppointmentIntoTheAddRow_AndTyping_AddsAnAppointment()
+        {
+            DataTable table = this.Field<DataSet>("scheduleData").Tables["Appointments"];
+            this.Appointments.Focus();
+            this.Appointments.ActiveCell = this.Appointments.Rows[199].Cells["Subject"];
+            typeof(Control).GetMethod("OnKeyDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.Appointments, new object[] { new KeyEventArgs(Keys.Down) });
+            Assert.Same(this.Appointments.Rows.TemplateAddRow, this.Appointments.ActiveRow);
+            Assert.Equal(DBNull.Value, this.Appointments.ActiveRow.Cells["OwnerKey"].Value);
+
+            this.Appointments.PerformAction(UltraGridAction.EnterEditMode);
+            this.Appointments.Controls.OfType<TextBox>().Single().Text = "Meeting";
+            this.Appointments.PerformAction(UltraGridAction.ExitEditMode);
+
+            Assert.Equal(201, table.Rows.Count);
+            Assert.Equal("Meeting", table.Rows[200]["Subject"]);
+            Assert.Equal("Meeting", this.Calendar.Appointments[200].Subject);
+        }
+
+        [Fact]
         public void ActivatingAnAppointmentRow_SelectsItsAppointment()
         {
             this.Appointments.ActiveRow = this.Appointments.Rows[120];

@@ -127,6 +127,22 @@ namespace DataBinding.Tests
         }
 
         [Fact]
+        public void TypingASubjectInTheAddRowOnTop_AddsAnAppointmentWithTheDefaults()
+        {
+            DataTable table = this.Field<DataSet>("_scheduleData").Tables["Appointments"];
+            Rectangle cell = this.Appointments.Rows.TemplateAddRow.Cells["Subject"].GetUIElement(null, null).Rect;
+            typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.Appointments, new object[] { new MouseEventArgs(MouseButtons.Left, 1, cell.X + 5, cell.Y + 5, 0) });
+            this.Appointments.Controls.OfType<TextBox>().Single().Text = "Dentist";
+            this.Appointments.PerformAction(UltraGridAction.ExitEditMode);
+            this.Appointments.ActiveRow = this.Appointments.Rows[0];
+
+            Assert.Equal(201, table.Rows.Count);
+            Assert.Equal("Dentist", table.Rows[200]["Subject"]);
+            Assert.Equal(false, table.Rows[200]["AllDayEvent"]);
+            Assert.Equal("Dentist", this.Calendar.Appointments[200].Subject);
+        }
+
+        [Fact]
         public void ChangingAnOwnersVisibleCell_ShowsOrHidesTheOwner()
         {
             UltraGridRow row = this.Owners.Rows[4];

@@ -166,6 +166,25 @@ namespace DisplayDataError.Tests
             this.Grid.PerformAction(UltraGridAction.ExitEditMode);
             Assert.Equal("No", this.Grid.Rows[2].Cells["Available"].Value);
         }
+
+        [Fact]
+        public void EmptyingAMemoryCellByTyping_DrawsItInTheErrorColour()
+        {
+            UltraGridCell cell = this.ActivateCell(1, "Memory");
+            this.Grid.PerformAction(UltraGridAction.EnterEditMode);
+            this.Grid.Controls.OfType<TextBox>().Single().Text = string.Empty;
+            this.Grid.PerformAction(UltraGridAction.ExitEditMode);
+            Assert.Equal(DBNull.Value, cell.Value);
+            this.ActivateCell(3, "Memory");
+
+            System.Drawing.Rectangle bounds = cell.GetUIElement(null, null).Rect;
+            using (System.Drawing.Bitmap shot = new System.Drawing.Bitmap(this.Grid.Width, this.Grid.Height))
+            {
+                this.Grid.DrawToBitmap(shot, new System.Drawing.Rectangle(0, 0, this.Grid.Width, this.Grid.Height));
+                Assert.Equal(System.Drawing.Color.Yellow.ToArgb(), shot.GetPixel(bounds.X + 2, bounds.Y + 2).ToArgb());
+                Assert.Equal(System.Drawing.Color.Red.ToArgb(), shot.GetPixel(bounds.Right - 12, bounds.Y + bounds.Height / 2).ToArgb());
+            }
+        }
     }
 
     public class ProgramTests

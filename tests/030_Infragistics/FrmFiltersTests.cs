@@ -120,6 +120,27 @@ namespace Infragistics030.Tests
         }
 
         [Fact]
+        public void HotTracking_DrawsTheHotTrackLookUnderTheMouse()
+        {
+            this.Find<CheckBox>("chkBasicDrawFilterHotTracking").Checked = true;
+            Assert.True(this.LabelLeftEdge().B > 150);
+
+            typeof(Control).GetMethod("OnMouseEnter", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.MarqueeLabel, new object[] { EventArgs.Empty });
+            Color hot = this.LabelLeftEdge();
+            Assert.True(hot.R > 150 && hot.B < 100);
+        }
+
+        // The marquee label's colour at its left edge, as it paints itself.
+        private Color LabelLeftEdge()
+        {
+            using (Bitmap bitmap = new Bitmap(this.MarqueeLabel.Width, this.MarqueeLabel.Height))
+            {
+                this.MarqueeLabel.DrawToBitmap(bitmap, new Rectangle(Point.Empty, bitmap.Size));
+                return bitmap.GetPixel(1, bitmap.Height - 2);
+            }
+        }
+
+        [Fact]
         public void ShowImageCheckBox_WithoutTheImageFile_SaysSo()
         {
             string message = CloseMessageBoxOf(() => this.Find<CheckBox>("chkBasicDrawFilterShowImage").Checked = true);

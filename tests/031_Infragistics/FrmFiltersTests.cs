@@ -75,6 +75,35 @@ namespace Infragistics031.Tests
         }
 
         [Fact]
+        public void WithoutTheDrawFilter_TheFocusedBarsActiveItemShowsAFocusRectangle()
+        {
+            UltraExplorerBar toolbox = this.Find<UltraExplorerBar>("expBarBasicDrawFilter");
+            toolbox.Focus();
+            toolbox.ActiveItem = toolbox.Groups[0].Items[2];
+            Assert.True(toolbox.Focused);
+            byte[] filtered = Drawn(toolbox);
+
+            this.Find<CheckBox>("chkBasicDrawFilterUseFilter").Checked = false;
+            toolbox.Focus();
+            Assert.NotEqual(filtered, Drawn(toolbox));
+            this.Find<CheckBox>("chkBasicDrawFilterUseFilter").Checked = true;
+            toolbox.Focus();
+            Assert.Equal(filtered, Drawn(toolbox));
+        }
+
+        // The control as it paints itself, as PNG bytes.
+        private static byte[] Drawn(Control control)
+        {
+            using (System.Drawing.Bitmap bitmap = new System.Drawing.Bitmap(control.Width, control.Height))
+            using (System.IO.MemoryStream stream = new System.IO.MemoryStream())
+            {
+                control.DrawToBitmap(bitmap, new System.Drawing.Rectangle(System.Drawing.Point.Empty, control.Size));
+                bitmap.Save(stream, System.Drawing.Imaging.ImageFormat.Png);
+                return stream.ToArray();
+            }
+        }
+
+        [Fact]
         public void UseCreationFilterCheckBox_BringsBackTheQuickCustomizeButton_AndPointsAtIt()
         {
             foreach (Form cue in Application.OpenForms.OfType<VisualCueForm>().ToArray())

@@ -1,16 +1,19 @@
 using System;
 using System.Collections.Generic;
+using System.Globalization;
 using System.IO;
 using System.Linq;
 using System.Reflection;
 using System.Text;
 using System.Windows.Forms;
 using PdfSharp.Pdf;
+using PdfSharp.Pdf.Advanced;
 using PdfSharp.Pdf.Content;
 using PdfSharp.Pdf.Content.Objects;
 using PdfSharp.Pdf.IO;
 using Xunit;
 using Main = Infragistics.Guidance.Documents.Main;
+using Strings = Infragistics.Guidance.Documents.Strings;
 
 namespace DocumentExporterGalleryCS.Tests
 {
@@ -104,14 +107,68 @@ namespace DocumentExporterGalleryCS.Tests
 					Collect(operand, result);
 		}
 
+		/// <summary>The texts written on each page, a line each.</summary>
+		private static List<string> PageTexts(string file)
+		{
+			List<string> pages = new List<string>();
+			using (PdfDocument document = PdfReader.Open(file, PdfDocumentOpenMode.Import))
+				foreach (PdfPage page in document.Pages)
+				{
+					StringBuilder text = new StringBuilder();
+					Collect(ContentReader.ReadContent(page), text);
+					pages.Add(text.ToString());
+				}
+			return pages;
+		}
+
+		/// <summary>The repeating header and footer are on each page the table runs onto, the divider where it breaks.</summary>
 		[Fact]
-		public void TableWritesItsHeaderAndFooter()
+		public void TableRepeatsItsHeaderAndFooterWithTheDividerAtEachBreak()
 		{
 			string file;
 			Press("Table_Click", out file);
-			string texts = Texts(file);
-			Assert.Contains("Table Header", texts);
-			Assert.Contains("Table Footer", texts);
+			List<string> pages = PageTexts(file);
+			Assert.True(pages.Count > 1);
+			for (int i = 0; i < pages.Count; i++)
+			{
+				Assert.Contains("Table Header", pages[i]);
+				Assert.Contains("Table Footer", pages[i]);
+				Assert.Equal(i < pages.Count - 1, pages[i].Contains("Table Divider"));
+			}
+		}
+
+		[Fact]
+		public void CanvasDrawsItsShapesAndLinksToTheSecondPage()
+		{
+			string file;
+			Press("Canvas_Click", out file);
+			List<string> pages = PageTexts(file);
+			Assert.Equal(2, pages.Count);
+			Assert.Contains(Strings.Canvas_GoToPage2, pages[0]);
+			using (PdfDocument document = PdfReader.Open(file, PdfDocumentOpenMode.Import))
+			{
+				// The nine shapes are painted (stroked, filled or both).
+				string[] paints = { "S", "s", "f", "F", "f*", "B", "B*", "b", "b*" };
+				Assert.True(ContentReader.ReadContent(document.Pages[0]).OfType<COperator>().Count(o => paints.Contains(o.Name)) >= 9);
+				PdfDictionary link = (PdfDictionary)((PdfReference)document.Pages[0].Elements.GetArray("/Annots").Elements[0]).Value;
+				Assert.Same(document.Pages[1], ((PdfReference)link.Elements.GetArray("/Dest").Elements[0]).Value);
+			}
+		}
+
+		[Fact]
+		public void InvoiceTotalIsTheSumOfItsRowsAndItsHeaderRepeats()
+		{
+			string file;
+			Press("Invoice_Click", out file);
+			List<string> pages = PageTexts(file);
+			List<string> lines = string.Join(Environment.NewLine, pages).Split(new[] { Environment.NewLine }, StringSplitOptions.None).ToList();
+			// A row is its quantity, "Item n", its unit price and its total.
+			List<int> items = Enumerable.Range(0, lines.Count).Where(i => lines[i].StartsWith(Strings.Shared_Item + " ")).ToList();
+			Assert.Equal(49, items.Count);
+			decimal sum = items.Sum(i => decimal.Parse(lines[i + 2], NumberStyles.Number, CultureInfo.CurrentCulture));
+			Assert.Contains(Strings.Invoice_Total + Strings.Shared_CurrencySymbol + sum.ToString("#,#0.00") + Strings.Shared_CurrencyString, lines);
+			Assert.True(pages.Count > 1);
+			Assert.All(pages, page => Assert.Contains(Strings.Invoice_Quantity, page));
 		}
 
 		[Fact]

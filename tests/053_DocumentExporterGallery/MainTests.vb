@@ -85,6 +85,29 @@ Public Class MainTests
         End If
     End Sub
 
+    ''' <summary>The texts written on each page.</summary>
+    Private Shared Function PageTexts(ByVal file As String) As List(Of String)
+        Dim pages As New List(Of String)
+        Using document As PdfDocument = PdfReader.Open(file, PdfDocumentOpenMode.Import)
+            For Each page As PdfPage In document.Pages
+                Dim written As New System.Text.StringBuilder()
+                Collect(ContentReader.ReadContent(page), written)
+                pages.Add(written.ToString())
+            Next
+        End Using
+        Return pages
+    End Function
+
+    ''' <summary>The header and footer are on each page the content runs onto, the divider on each page it goes on from.</summary>
+    Private Shared Sub AssertRepeats(ByVal pages As List(Of String), ByVal header As String, ByVal footer As String, ByVal divider As String)
+        Assert.True(pages.Count > 1)
+        For i As Integer = 0 To pages.Count - 1
+            Assert.Contains(header, pages(i))
+            Assert.Contains(footer, pages(i))
+            Assert.Equal(i < pages.Count - 1, pages(i).Contains(divider))
+        Next
+    End Sub
+
     Private Function PageCount(ByVal file As String) As Integer
         Using document As PdfDocument = PdfReader.Open(file, PdfDocumentOpenMode.Import)
             Return document.PageCount
@@ -110,8 +133,8 @@ Public Class MainTests
         AssertWrites("Attachments_Click", Res.Attachments_Content)
     End Sub
     <Fact>
-    Public Sub Bands()
-        AssertWrites("Bands_Click", Res.Bands_Band, Res.Bands_BandHeader, Res.Bands_BandFooter)
+    Public Sub BandsRepeatHeaderAndFooterWithTheDividerAtEachBreak()
+        AssertRepeats(PageTexts(Press("Bands_Click")), Res.Bands_BandHeader, Res.Bands_BandFooter, Res.Bands_BandDivider)
     End Sub
     <Fact>
     Public Sub Condition()
@@ -186,16 +209,23 @@ Public Class MainTests
         AssertWrites("FontEmbedding_Click", Res.FontEmbedding_ContentHeader)
     End Sub
     <Fact>
-    Public Sub Grid()
-        AssertWrites("Grid_Click", Res.Grid_Grid, Res.Grid_GridHeader)
+    Public Sub GridRepeatsHeaderAndFooterWithTheDividerAtEachBreak()
+        AssertRepeats(PageTexts(Press("Grid_Click")), Res.Grid_GridHeader, Res.Grid_GridFooter, Res.Grid_GridDivider)
     End Sub
     <Fact>
     Public Sub Grouping()
         AssertWrites("Grouping_Click", Res.Grouping_Vertical, Res.Grouping_Horizontal)
     End Sub
+    ''' <summary>Next Link goes to the target of the text after it, a named place of the document.</summary>
     <Fact>
-    Public Sub Hyperlinks()
-        AssertWrites("Hyperlinks_Click", Res.Hyperlinks_Hyperlinks, Res.Hyperlinks_NextLink)
+    Public Sub HyperlinksGoToTheirTargets()
+        Using document As PdfDocument = PdfReader.Open(Press("Hyperlinks_Click"), PdfDocumentOpenMode.Import)
+            Dim annotations = document.Pages(0).Elements.GetArray("/Annots")
+            Dim nextLink = DirectCast(DirectCast(annotations.Elements(0), PdfSharp.Pdf.Advanced.PdfReference).Value, PdfDictionary)
+            Assert.Equal("Link2", nextLink.Elements.GetDictionary("/A").Elements.GetString("/D"))
+            Dim names = document.Internals.Catalog.Elements.GetDictionary("/Names").Elements.GetDictionary("/Dests").Elements.GetArray("/Names")
+            Assert.Contains("Link2", names.Elements.OfType(Of PdfString)().Select(Function(n) n.Value))
+        End Using
     End Sub
     <Fact>
     Public Sub Images()
@@ -205,9 +235,12 @@ Public Class MainTests
     Public Sub Invoice()
         AssertWrites("Invoice_Click", Res.Invoice_CompanyName, Res.Invoice_Total)
     End Sub
+    ''' <summary>The quick table's second row has one cell spanning both columns (100 + 200 points): its text wraps at that width.</summary>
     <Fact>
-    Public Sub LightweightElements()
-        AssertWrites("LightweightElements_Click", Res.LightweightElements_QuickList, Res.LightweightElements_ListItem & " 3")
+    Public Sub LightweightElementsSpanTheQuickTablesColumns()
+        Dim lines As String() = Texts(Press("LightweightElements_Click")).Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        Assert.Contains(Res.LightweightElements_ListItem & " 3", lines)
+        Assert.Contains(lines, Function(l) l.StartsWith("Lorem ipsum dolor sit amet, consectetur adipiscing"))
     End Sub
     <Fact>
     Public Sub List()
@@ -237,9 +270,13 @@ Public Class MainTests
     Public Sub RuledLine()
         AssertWrites("RuledLine_Click", Res.RuledLine_Description)
     End Sub
+    ''' <summary>The subsegment's repeating header starts each page its items run onto; the segment's footer ends the last.</summary>
     <Fact>
-    Public Sub Segments()
-        AssertWrites("Segments_Click", Res.Segments_SegmentHeader & " 1", Res.Segments_SegmentFooter)
+    Public Sub SegmentsRepeatTheSubsegmentHeader()
+        Dim pages As List(Of String) = PageTexts(Press("Segments_Click"))
+        Assert.True(pages.Count > 1)
+        Assert.All(pages, Sub(page) Assert.Contains(Res.Segments_SubsegmentHeader, page))
+        Assert.Contains(Res.Segments_SegmentFooter, pages.Last())
     End Sub
     <Fact>
     Public Sub Shapes()
@@ -278,9 +315,16 @@ Public Class MainTests
     Public Sub Tree()
         AssertWrites("Tree_Click", Res.Tree_Root)
     End Sub
+    ''' <summary>The canvas holds its label and its link to the second page, which the page break leaves.</summary>
     <Fact>
-    Public Sub Canvas()
-        AssertTitle("Canvas_Click", Res.Canvas_Title)
+    Public Sub CanvasLinksToTheSecondPage()
+        Dim file As String = Press("Canvas_Click")
+        Assert.Contains(Res.Canvas_GoToPage2, PageTexts(file)(0))
+        Using document As PdfDocument = PdfReader.Open(file, PdfDocumentOpenMode.Import)
+            Assert.Equal(2, document.PageCount)
+            Dim link = DirectCast(DirectCast(document.Pages(0).Elements.GetArray("/Annots").Elements(0), PdfSharp.Pdf.Advanced.PdfReference).Value, PdfDictionary)
+            Assert.Same(document.Pages(1), DirectCast(link.Elements.GetArray("/Dest").Elements(0), PdfSharp.Pdf.Advanced.PdfReference).Value)
+        End Using
     End Sub
 
     <Fact>

@@ -136,6 +136,21 @@ Public Class FormsTests
     End Sub
 
     <Fact>
+    Public Sub PrintGanttView_ShowsItsSettingsRightOfTheChart()
+        Dim form As Form = Shown("PrintGanttView")
+        Try
+            Dim tabs As Control = Field(Of Control)(form, "ultraTabControl1")
+            Dim chart As Control = Field(Of Control)(form, "ultraGanttView1")
+            Dim combo As Control = Field(Of Control)(form, "cmbShowLegend")
+            Assert.True(tabs.Height > 200 AndAlso chart.Width > 300)
+            Assert.True(form.RectangleToClient(tabs.RectangleToScreen(tabs.ClientRectangle)).Left >= form.RectangleToClient(chart.RectangleToScreen(chart.ClientRectangle)).Right)
+            Assert.True(combo.Visible AndAlso combo.Width > 0 AndAlso tabs.ClientRectangle.Contains(tabs.PointToClient(combo.PointToScreen(Drawing.Point.Empty))))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DataBinding_ActivatingAnAppointmentRow_SelectsItsAppointment()
         Dim form As Form = Shown("DataBinding")
         Try

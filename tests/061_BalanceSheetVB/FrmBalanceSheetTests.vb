@@ -44,6 +44,35 @@ Public Class FrmBalanceSheetTests
     End Sub
 
     <Fact>
+    Public Sub ReceivedThenPaymentInTheAddRow_AddsOneRow_WhoseBalanceFollowsEachValue()
+        Dim form As New frmBalanceSheet()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = form.ugBalanceSheet
+            Dim mouseDown = GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic)
+            Dim received = grid.Rows.TemplateAddRow.Cells("Received").GetUIElement(Nothing, Nothing).Rect
+            Dim payment = grid.Rows.TemplateAddRow.Cells("Payment").GetUIElement(Nothing, Nothing).Rect
+
+            mouseDown.Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, received.X + 5, received.Y + 5, 0)})
+            grid.Controls.OfType(Of TextBox)().Single().Text = "300"
+            grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
+            Dim added = grid.Rows(10)
+            Assert.Equal(3667D, CDec(added.Cells("Balance").Value))
+
+            mouseDown.Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, payment.X + 5, payment.Y + 5, 0)})
+            grid.Controls.OfType(Of TextBox)().Single().Text = "100"
+            grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
+
+            Assert.Equal(11, grid.Rows.Count)
+            Assert.Equal(100D, CDec(added.Cells("Payment").Value))
+            Assert.Equal(3567D, CDec(added.Cells("Balance").Value))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FormulaReferences_OtherRows_WholeColumns_NamedValues_AndManualFrequency()
         Dim culture = Thread.CurrentThread.CurrentCulture
         Dim form As New frmBalanceSheet()

@@ -20,4 +20,21 @@ Public Class Form1Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ScrollToLastRow_ShowsTheLastOrderAboveTheHorizontalScrollBar()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            form.RetrieveData.PerformClick()
+            Application.DoEvents()
+            form.ScrollToLastRow.PerformClick()
+            Application.DoEvents()
+            Dim bar = form.UltraGrid1.Controls.OfType(Of HScrollBar)().Single(Function(b) b.Visible)
+            Dim row = form.UltraGrid1.ActiveRow.GetUIElement().Rect
+            Assert.InRange(row.Bottom, bar.Top - row.Height, bar.Top)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

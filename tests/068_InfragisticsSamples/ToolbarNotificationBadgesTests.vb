@@ -78,4 +78,43 @@ Public Class ToolbarNotificationBadgesTests
         End Using
     End Sub
 
+    ''' <summary>The red pixels the strip that shows the tool draws over the tool.</summary>
+    Private Shared Function RedOn(form As Form, caption As String) As Integer
+        Dim strip = AllStrips(form).First(Function(s) s.Items.Cast(Of ToolStripItem)().Any(Function(i) i.Text = caption))
+        Dim item = strip.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = caption)
+        Using image As New Bitmap(strip.Width, strip.Height)
+            strip.DrawToBitmap(image, New Rectangle(Point.Empty, strip.Size))
+            Dim red = 0
+            For x = item.Bounds.Left To item.Bounds.Right - 1
+                For y = item.Bounds.Top To item.Bounds.Bottom - 1
+                    Dim c = image.GetPixel(x, y)
+                    If c.R > 200 AndAlso c.G < 80 AndAlso c.B < 80 Then red += 1
+                Next
+            Next
+            Return red
+        End Using
+    End Function
+
+    Private Shared Function AllStrips(root As Control) As ToolStrip()
+        Return root.Controls.Cast(Of Control)().SelectMany(Function(c) If(TypeOf c Is ToolStrip, {DirectCast(c, ToolStrip)}, AllStrips(c))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub Badges_ShowOnTheToolsOfTheAreasChecked()
+        Using form As New ToolbarNotificationBadges()
+            form.Show()
+            Application.DoEvents()
+            Dim m = Manager(form)
+            Dim left = m.Tools("LeftAlign").SharedProps.Caption
+            Assert.True(RedOn(form, left) > 20)
+            F(Of UltraCheckEditor)(form, "ultraCheckEditor3").Checked = False
+            Assert.Equal(0, RedOn(form, left))
+            ' The quick access toolbar's tools get theirs when its box is checked.
+            Dim save = m.Tools("Save").SharedProps.Caption
+            Assert.Equal(0, RedOn(form, save))
+            F(Of UltraCheckEditor)(form, "ultraCheckEditor4").Checked = True
+            Assert.True(RedOn(form, save) > 20)
+        End Using
+    End Sub
+
 End Class

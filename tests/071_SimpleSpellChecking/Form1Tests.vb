@@ -113,6 +113,19 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub TextBox_MarksEachMisspeltWordAsYouType()
+        form.ultraTabControl1.SelectedTab = form.ultraTabControl1.Tabs(1)
+        Application.DoEvents()
+        Dim marks = Function() form.tbSpellChecked.Controls.Cast(Of Control)().Where(Function(c) c.BackColor = Color.Red).ToList()
+        Assert.Equal(2, marks().Count)
+        form.tbSpellChecked.Text = "Teh end"
+        Dim mark = marks().Single()
+        Assert.Equal(form.tbSpellChecked.GetPositionFromCharIndex(0).X, mark.Left)
+        form.tbSpellChecked.Text = "The end"
+        Assert.Empty(marks())
+    End Sub
+
+    <Fact>
     Public Sub NonModalCheck_StaysOpenUntilClosed_AndAddsAWordToTheUserDictionary()
         form.ultraTabControl1.SelectedTab = form.ultraTabControl1.Tabs(2)
         form.uteSpellChecked.Text = "Teh end."
@@ -148,6 +161,16 @@ Public Class Form1Tests
         Assert.NotNull(Field("gridEditorTextBox"))
         grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
         Assert.Null(Field("gridEditorTextBox"))
+    End Sub
+
+    <Fact>
+    Public Sub GridCheck_ChangesTheMisspeltWordOfTheCell()
+        Dim grid = form.ugSpellChecked
+        form.ultraTabControl1.SelectedTab = form.ultraTabControl1.Tabs(3)
+        grid.ActiveCell = grid.Rows(1).Cells("Checked Text")
+        Assert.Equal(1, Click(form.btSpellCheckUgModally, Sub(d) Press(d, "Change")))
+        grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
+        Assert.Equal("Another row of text to check.", grid.Rows(1).Cells("Checked Text").Text)
     End Sub
 
     <Fact>

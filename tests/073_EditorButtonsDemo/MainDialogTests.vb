@@ -142,6 +142,22 @@ Public Class MainDialogTests
     End Sub
 
     <Fact>
+    Public Sub CalculatorDropDown_ArrowOpensACalculatorOnTheValue_AndEqualsPutsTheResultBack()
+        Dim editor = dialog.ultraCalculatorDropDown1
+        editor.Value = 12
+        Raise(editor, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, editor.ClientSize.Width - 3, 5, 0))
+        Dim calculator = DirectCast(GetType(UltraWinCalc.UltraCalculatorDropDown).GetField("calculator", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(editor), UltraWinCalc.UltraCalculator)
+        Assert.True(calculator.Visible)
+        Assert.Equal("12", calculator.Text)
+        Dim press = Sub(key As String) Raise(calculator.Controls.OfType(Of Button)().Single(Function(b) b.Text = key), "OnClick", EventArgs.Empty)
+        press("+")
+        press("3")
+        press("=")
+        Assert.False(calculator.Visible)
+        Assert.Equal(15D, Convert.ToDecimal(editor.Value))
+    End Sub
+
+    <Fact>
     Public Sub CurrencyEditor_CalculatorStartsFromTheAmount_AndEqualsPutsTheResultBack()
         Dim editor = dialog.ultraCurrencyEditor1
         editor.Value = 12.5D

@@ -120,6 +120,26 @@ Public Class FormTreeFilterSamplesTests
     End Sub
 
     <Fact>
+    Public Sub CustomColorFilter_LeavesTheSeparatorsSpaceBetweenTheWords()
+        Using form = ShowForm()
+            Dim basic = F(Of UltraTree)(form, "treeDrawBasic")
+            F(Of CheckBox)(form, "checkBoxCustomColorNodeTextDrawFilter").Checked = True
+            Dim bmp = Pixels(basic)
+            ' On the first node's line, the last blue column and the first red one.
+            Dim lastBlue = -1, firstRed = -1
+            Dim line = basic.Nodes(0).Bounds
+            For x = 0 To bmp.Width - 1
+                For y = line.Top To line.Bottom - 1
+                    Dim c = bmp.GetPixel(x, y)
+                    If c.B > 150 AndAlso c.R < 100 Then lastBlue = x
+                    If c.R > 150 AndAlso c.B < 100 AndAlso firstRed < 0 Then firstRed = x
+                Next
+            Next
+            Assert.True(firstRed - lastBlue >= 3, lastBlue & " .. " & firstRed)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CreationFilters_TakeOutTheScrollBar_AndIndentChildNodesLess()
         Using form = ShowForm()
             Dim tabs = F(Of UltraTabControl)(form, "tabControlCreation")

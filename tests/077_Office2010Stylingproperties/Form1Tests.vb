@@ -77,4 +77,48 @@ Public Class Form1Tests
         End Using
     End Sub
 
+    ' Whether the control, as it paints itself, shows a blue pixel (the Office glyphs' ring and dot).
+    Private Shared Function ShowsBlue(control As Control) As Boolean
+        Using bitmap As New Bitmap(control.Width, control.Height)
+            control.DrawToBitmap(bitmap, New Rectangle(Point.Empty, control.Size))
+            For x = 0 To bitmap.Width - 1
+                For y = 0 To bitmap.Height - 1
+                    Dim c = bitmap.GetPixel(x, y)
+                    If c.B > 120 AndAlso c.B > c.R + 60 Then Return True
+                Next
+            Next
+        End Using
+        Return False
+    End Function
+
+    <Fact>
+    Public Sub GlyphCheckBox_DrawsTheOffice2010GlyphsBlue_AndTheStandardOnesPlain()
+        Using form As New Form1()
+            form.Show()
+            Application.DoEvents()
+            form.UltraCheckEditor2.Checked = True
+            Assert.True(ShowsBlue(form.UltraOptionSet1))
+            Assert.True(ShowsBlue(form.UltraCheckEditor2))
+            form.chkApplyGlyph.Checked = False
+            Assert.False(ShowsBlue(form.UltraOptionSet1))
+            Assert.False(ShowsBlue(form.UltraCheckEditor2))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ToolbarStyleCombo_ShowsTheStylesColoursOnTheRibbon()
+        Using form As New Form1()
+            form.Show()
+            Application.DoEvents()
+            Dim view = form._Form1_Toolbars_Dock_Area_Top.Controls.Cast(Of Control)().Single(Function(c) c.GetType().Name = "RibbonView")
+            form.cmbStyle.Value = ToolbarStyle.Office2013
+            ' (The ribbon takes changes up while the application is idle.)
+            Application.RaiseIdle(EventArgs.Empty)
+            Assert.Equal(Color.White.ToArgb(), view.BackColor.ToArgb())
+            form.cmbStyle.Value = ToolbarStyle.Office2010
+            Application.RaiseIdle(EventArgs.Empty)
+            Assert.NotEqual(Color.White.ToArgb(), view.BackColor.ToArgb())
+        End Using
+    End Sub
+
 End Class

@@ -133,4 +133,16 @@ Public Class UltraTreePropertyGridTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Start_ThePropertyTreeFillsTheControlBelowTheToolbar()
+        Using host = Program.CreateHostForm()
+            host.Show()
+            Application.DoEvents()
+            Dim shown = host.Controls.OfType(Of UltraTreePropertyGrid)().Single()
+            Assert.False(shown.Panel2.Bounds.IntersectsWith(shown._UltraTreePropertyGrid_Toolbars_Dock_Area_Top.Bounds))
+            Assert.True(shown.Panel2.Height > shown.Height \ 2)
+            Assert.True(shown.Panel2.Width > shown.ClientSize.Width - 10)
+        End Using
+    End Sub
+
 End Class

@@ -22,6 +22,11 @@ Public Class UltraTrackBarFormTests
         Invoke(trackBar, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
     End Sub
 
+    ' The left button pressed, moved or released at a point of the track bar.
+    Private Shared Sub Mouse(trackBar As UltraTrackBar, method As String, x As Integer, y As Integer)
+        Invoke(trackBar, method, New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+    End Sub
+
     Private Shared Sub Invoke(target As Object, method As String, arg As Object)
         GetType(UltraTrackBar).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {arg})
     End Sub
@@ -99,6 +104,54 @@ Public Class UltraTrackBarFormTests
             Assert.Equal(100, scale.Value)
             ClickTrack(scale, 150)
             Assert.Equal(150, scale.Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SizeButtons_GoToTheEnds_AndStepByOne()
+        Using form As New UltraTrackBarForm()
+            form.Show()
+            Dim width = F(Of UltraTrackBar)(form, "utbRectWidth")
+            ' The buttons sit on the track's line, above the tick marks: min and decrement at the
+            ' left end, increment and max at the right.
+            Dim y As Integer = (width.Height - 6) \ 2
+            For Each x As Integer In New Integer() {3, width.Width - 25}
+                Mouse(width, "OnMouseDown", x, y)
+                Mouse(width, "OnMouseUp", x, y)
+            Next
+            Assert.Equal("Rectangle Width = 1", F(Of Control)(form, "lblRectWidth").Text)
+            Mouse(width, "OnMouseDown", width.Width - 3, y)
+            Mouse(width, "OnMouseUp", width.Width - 3, y)
+            Assert.Equal("Rectangle Width = " & width.MaxValue, F(Of Control)(form, "lblRectWidth").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub HueThumb_DraggedToTheMiddle_GivesAMiddleHue()
+        Using form As New UltraTrackBarForm()
+            form.Show()
+            Dim hue = F(Of UltraTrackBar)(form, "utbHue")
+            Dim y As Integer = (hue.Height - 6) \ 2
+            ' At hue 0 the thumb is at the track's left end.
+            Mouse(hue, "OnMouseDown", 6, y)
+            Mouse(hue, "OnMouseMove", hue.Width \ 2, y)
+            Mouse(hue, "OnMouseUp", hue.Width \ 2, y)
+            Assert.InRange(hue.Value, 170, 190)
+            Assert.Equal("Hue = " & hue.Value, F(Of Control)(form, "lblHue").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub HueTrack_ShowsTheColourOfEachValue()
+        Using form As New UltraTrackBarForm()
+            form.Show()
+            Dim hue = F(Of UltraTrackBar)(form, "utbHue")
+            Using bitmap As New Bitmap(hue.Width, hue.Height)
+                hue.DrawToBitmap(bitmap, New Rectangle(Point.Empty, bitmap.Size))
+                ' A third along the track lies about hue 120: green.
+                Dim c = bitmap.GetPixel(hue.Width \ 3, (hue.Height - 6) \ 2)
+                Assert.True(c.G > 200 AndAlso c.R < 100 AndAlso c.B < 100, c.ToString())
+            End Using
         End Using
     End Sub
 

@@ -98,6 +98,71 @@ Public Class TabControlsFormTests
             End Sub)
     End Sub
 
+    ' A left click on the tab control at the point (its tab row, buttons or note-page ears).
+    Private Shared Sub ClickAt(tabs As UltraTabControl, x As Integer, y As Integer)
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tabs, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+    End Sub
+
+    <Theory>
+    <InlineData("Tab")>
+    <InlineData("TabStrip")>
+    Public Sub PageScrollButtons_ScrollTheTabRow(which As String)
+        Run(Sub(form)
+                Member(Of UltraComboEditor)(form, "ultraComboEditor_" & which & "_ScrollButtons").SelectedIndex = 3
+                Dim tabs = Target(form, which)
+                ' The row ends in the previous page and next page buttons; the first tab shown is picked after each.
+                ClickAt(tabs, tabs.Width - 8, 10)
+                ClickAt(tabs, 5, 10)
+                Assert.True(tabs.SelectedTab.Index > 1)
+                ClickAt(tabs, tabs.Width - 24, 10)
+                ClickAt(tabs, 5, 10)
+                Assert.Equal(0, tabs.SelectedTab.Index)
+            End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("Tab")>
+    <InlineData("TabStrip")>
+    Public Sub HeaderCloseButton_ClosesTheSelectedTab(which As String)
+        Run(Sub(form)
+                Member(Of UltraComboEditor)(form, "ultraComboEditor_" & which & "_CloseButtons").SelectedIndex = 2
+                Dim tabs = Target(form, which)
+                ClickAt(tabs, tabs.Width - 8, 10)
+                Assert.False(tabs.Tabs(0).Visible)
+                Assert.Same(tabs.Tabs(1), tabs.SelectedTab)
+            End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("Tab")>
+    <InlineData("TabStrip")>
+    Public Sub TabListButton_ListsTheTabs_AndAPickSelectsIt(which As String)
+        Run(Sub(form)
+                Member(Of UltraCheckEditor)(form, "ultraCheckEditor_" & which & "_ShowListButton").Checked = True
+                Dim tabs = Target(form, which)
+                ClickAt(tabs, tabs.Width - 8, 10)
+                Dim menu = DirectCast(GetType(UltraTabControl).GetField("tabListMenu", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tabs), ContextMenuStrip)
+                Assert.Equal(tabs.Tabs.Count, menu.Items.Count)
+                menu.Items(5).PerformClick()
+                menu.Close()
+                Assert.Equal(5, tabs.SelectedTab.Index)
+            End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("Tab")>
+    <InlineData("TabStrip")>
+    Public Sub NotePageStyle_TurnsToTheNextAndPreviousTabAtItsEars(which As String)
+        Run(Sub(form)
+                Member(Of UltraComboEditor)(form, "ultraComboEditor_" & which & "_Style").SelectedIndex = 1
+                Dim tabs = Target(form, which)
+                ClickAt(tabs, tabs.Width - 5, 5)
+                Assert.Equal(1, tabs.SelectedTab.Index)
+                ClickAt(tabs, 5, 5)
+                Assert.Equal(0, tabs.SelectedTab.Index)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub SelectingAStripTab_ShowsItsNumberInTheSharedEditor()
         Run(Sub(form)

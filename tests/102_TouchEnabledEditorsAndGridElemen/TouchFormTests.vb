@@ -46,6 +46,23 @@ Public Class TouchFormTests
     End Sub
 
     <Fact>
+    Public Sub EnableTouchCheckBox_MakesTheEditorsAndGridRowsSmaller_ThenLargerAgain()
+        Using form As New TouchForm()
+            form.Show()
+            Dim editor = Find(Of UltraTextEditor)(form, "ultraTextEditor")
+            Dim row = Function() Grid(form).Rows(0).GetUIElement().Rect.Height
+            Dim editorHeight = editor.Height
+            Dim rowHeight = row()
+            Toggle(form, "ultraCheckEditor_EnableTouch")
+            Assert.True(editor.Height < editorHeight)
+            Assert.True(row() < rowHeight)
+            Toggle(form, "ultraCheckEditor_EnableTouch")
+            Assert.Equal(editorHeight, editor.Height)
+            Assert.Equal(rowHeight, row())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EnableTouchButton_TogglesTheProviderAndItsText()
         Using form As New TouchForm()
             form.Show()

@@ -86,4 +86,27 @@ Public Class MainFormTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub TheSelectedSuggestion_ShowsTheChosenBackColourBehindTheTypedText()
+        Run(Sub(form, list)
+                form.btn_ForegroundPink.PerformClick()
+                form.UltraComboEditor1.Focus()
+                Dim onKeyPress = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                For Each c As Char In "es"
+                    onKeyPress.Invoke(form.UltraComboEditor1, New Object() {New KeyPressEventArgs(c)})
+                Next
+                Dim suggestions = form.Controls.OfType(Of ListBox)().Single(Function(l) l.Visible)
+                Dim pink = form.btn_ForegroundPink.BackColor.ToArgb()
+                Using shot As New Bitmap(suggestions.Width, suggestions.ItemHeight), g = Graphics.FromImage(shot)
+                    Dim onDrawItem = GetType(ListBox).GetMethod("OnDrawItem", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                    Dim draw = Function(state As DrawItemState) As Boolean
+                                   onDrawItem.Invoke(suggestions, New Object() {New DrawItemEventArgs(g, suggestions.Font, New Rectangle(0, 0, shot.Width, shot.Height), 0, state)})
+                                   Return Enumerable.Range(0, shot.Width).Any(Function(x) shot.GetPixel(x, shot.Height \ 2).ToArgb() = pink)
+                               End Function
+                    Assert.False(draw(DrawItemState.None))
+                    Assert.True(draw(DrawItemState.Selected))
+                End Using
+            End Sub)
+    End Sub
+
 End Class

@@ -143,5 +143,22 @@ namespace AutoSuggestWithHighlight.Tests
             Assert.Equal("9", grid.Rows[0].Cells["Label"].Value);
             Assert.Equal("September", grid.Rows[0].Cells["Label"].Text);
         }
+
+        [Fact]
+        public void WithoutAutoComplete_TheGridsLabelCellTakesTypedText_AndLeavingItShowsTheMonthTyped()
+        {
+            UltraGrid grid = this.Find<UltraGrid>("ultraGrid1");
+            this.Find<UltraOptionSet>("optionAutoComplete").CheckedIndex = 1;
+            grid.Focus();
+            grid.ActiveCell = grid.Rows.TemplateAddRow.Cells["Label"];
+            typeof(Control).GetMethod("OnKeyPress", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(grid, new object[] { new KeyPressEventArgs('m') });
+            ComboBox cell = grid.Controls.OfType<ComboBox>().Single();
+            Assert.Equal(ComboBoxStyle.DropDown, cell.DropDownStyle);
+            Assert.Equal("m", cell.Text);
+            cell.Text = "may";
+            grid.PerformAction(UltraGridAction.ExitEditMode);
+            Assert.Equal("5", grid.Rows[0].Cells["Label"].Value);
+            Assert.Equal("May", grid.Rows[0].Cells["Label"].Text);
+        }
     }
 }

@@ -102,4 +102,23 @@ Public Class SampleFormTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub WithoutAutoComplete_TheGridsLabelCellTakesTypedText_AndLeavingItShowsTheMonthTyped()
+        Run(Sub(form, label, list)
+                Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
+                Find(Of UltraOptionSet)(form, "optionAutoComplete").CheckedIndex = 0
+                grid.Focus()
+                grid.ActiveCell = grid.Rows.TemplateAddRow.Cells("Label")
+                GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, New Object() {New KeyPressEventArgs("m"c)})
+                Dim cell = grid.Controls.OfType(Of ComboBox)().Single()
+                Assert.Equal(ComboBoxStyle.DropDown, cell.DropDownStyle)
+                Assert.Equal("m", cell.Text)
+                cell.Text = "may"
+                grid.PerformAction(UltraGridAction.ExitEditMode)
+                Dim row = grid.Rows.Cast(Of UltraGridRow)().Single()
+                Assert.Equal("5", row.Cells("Label").Value)
+                Assert.Equal("May", row.Cells("Label").Text)
+            End Sub)
+    End Sub
+
 End Class

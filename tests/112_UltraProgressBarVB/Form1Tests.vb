@@ -28,6 +28,36 @@ Public Class Form1Tests
             End Sub)
     End Sub
 
+    ''' <summary>The bar as drawn on screen.</summary>
+    Private Shared Function Drawn(bar As Control) As Bitmap
+        Dim image As New Bitmap(bar.Width, bar.Height)
+        bar.DrawToBitmap(image, New Rectangle(Point.Empty, bar.Size))
+        Return image
+    End Function
+
+    <Fact>
+    Public Sub TrackBarValue_FillsBothBarsThatFar_UnderTheLabel()
+        Run(Sub(form)
+                form.trackBarValue.Value = 50
+                Dim fill = SystemColors.Highlight.ToArgb()
+                Using horizontal = Drawn(form.ultraProgressBarHorizontal), vertical = Drawn(form.ultraProgressBarVertical)
+                    Assert.Equal(fill, horizontal.GetPixel(horizontal.Width \ 4, 3).ToArgb())
+                    Assert.NotEqual(fill, horizontal.GetPixel(horizontal.Width * 3 \ 4, 3).ToArgb())
+                    Assert.Equal(fill, vertical.GetPixel(3, vertical.Height * 3 \ 4).ToArgb())
+                    Assert.NotEqual(fill, vertical.GetPixel(3, vertical.Height \ 4).ToArgb())
+                End Using
+                ' The label ("50%") is drawn in the middle of the bar while it is shown.
+                Dim middle = Function() As Integer
+                                 Using image = Drawn(form.ultraProgressBarHorizontal)
+                                     Return Enumerable.Range(2, image.Width - 4).Count(Function(x) image.GetPixel(x, image.Height \ 2).ToArgb() <> fill AndAlso image.GetPixel(x, image.Height \ 2).ToArgb() <> form.ultraProgressBarHorizontal.BackColor.ToArgb())
+                                 End Using
+                             End Function
+                Assert.True(middle() > 0)
+                form.checkBoxLabel.Checked = False
+                Assert.Equal(0, middle())
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub FormatCombo_AndLabelCheck_SetTheBarsLabel()
         Run(Sub(form)

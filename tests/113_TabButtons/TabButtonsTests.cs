@@ -25,6 +25,23 @@ namespace TabButtons.Tests
         }
 
         [Fact]
+        public void AllowTabClosing_PutsCloseButtonsOnTheTabs_ThatCloseThem()
+        {
+            using (var form = new TabButtons())
+            {
+                form.Show();
+                var tabs = Find<UltraTabControl>(form, "ultraTabControl1");
+                Find<UltraCheckEditor>(form, "chkAllowTabClosing").Checked = true;
+                // The first tab's close button ends it: its caption, padding and the button.
+                int right = TextRenderer.MeasureText(tabs.Tabs[0].Text, tabs.Font).Width + 34;
+                typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(tabs, new object[] { new MouseEventArgs(MouseButtons.Left, 1, right - 11, 11, 0) });
+                Assert.False(tabs.Tabs[0].Visible);
+                Assert.Same(tabs.Tabs[1], tabs.SelectedTab);
+                Assert.Equal("Tab 2", Find<Control>(form, "tbSharedPane").Text);
+            }
+        }
+
+        [Fact]
         public void Load_AddsNineTabsAndFillsTheCombos()
         {
             using (var form = new TabButtons())

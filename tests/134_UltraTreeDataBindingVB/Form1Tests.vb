@@ -128,4 +128,69 @@ Public Class Form1Tests
         End Try
     End Sub
 
+    ' The colour near the top right of the cell's own part, the tree drawn into a picture.
+    Private Shared Function CellColor(tree As UltraTree, cell As UltraTreeNodeCell) As Color
+        Dim element = tree.UIElement.GetDescendant(GetType(Infragistics.Win.UIElement), cell)
+        Using picture As New Bitmap(tree.Width, tree.Height)
+            tree.DrawToBitmap(picture, New Rectangle(Point.Empty, picture.Size))
+            Return picture.GetPixel(element.Rect.Right - 3, element.Rect.Y + 2)
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub FreeFormView_PaintsTheCyanNames_AndTheGreenTotalsOfAHundredOrMore()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            form.optViewStyle.Value = ViewStyle.FreeForm
+            Dim customer = form.ultraTree1.Nodes(0)
+            customer.Expanded = True
+            Assert.Equal(Color.Cyan.ToArgb(), CellColor(form.ultraTree1, customer.Cells("FirstName")).ToArgb())
+            Assert.Equal(149.97D, customer.Nodes(0).Cells("Total").Value)
+            Assert.Equal(Color.Green.ToArgb(), CellColor(form.ultraTree1, customer.Nodes(0).Cells("Total")).ToArgb())
+            Assert.Equal(Color.Chartreuse.ToArgb(), CellColor(form.ultraTree1, customer.Nodes(1).Cells("Total")).ToArgb())
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AlwaysShowBandNodes_PutsEachCustomersInvoicesUnderAnInvoicesNode()
+        Using form = LoadedForm()
+            form.chkAlwaysShowBandNodes.Checked = True
+            Dim band = form.ultraTree1.Nodes(0).Nodes(0)
+            Assert.True(band.IsBandNode)
+            Assert.Equal("Invoices", band.Text)
+            Assert.Equal(2, band.Nodes.Count)
+            form.chkAlwaysShowBandNodes.Checked = False
+            Assert.False(form.ultraTree1.Nodes(0).Nodes(0).IsBandNode)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CheckBoxes_StandClearOfTheGroupBoxes()
+        Using form As New Form1()
+            For Each check In {form.chkAutoFitColumns, form.chkAlwaysShowBandNodes}
+                Assert.False(check.Bounds.IntersectsWith(form.ultraGroupBox1.Bounds), check.Name)
+                Assert.False(check.Bounds.IntersectsWith(form.ultraGroupBox2.Bounds), check.Name)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AutoFitColumns_StretchesTheOutlookExpressCellsToTheTreesWidth()
+        Using form = LoadedForm()
+            form.optBindTo.CheckedIndex = 1
+            form.optViewStyle.Value = ViewStyle.OutlookExpress
+            form.ultraTree1.Size = New Size(600, 300)
+            Dim before = form.ultraTree1.UIElement.GetDescendant(GetType(NodeTextUIElement)).Rect.Right
+            form.chkAutoFitColumns.Checked = True
+            Dim width = form.ultraTree1.ClientSize.Width
+            Dim after = form.ultraTree1.UIElement.GetDescendant(GetType(NodeTextUIElement)).Rect.Right
+            Assert.True(before < 300)
+            Assert.InRange(after, width - 40, width)
+        End Using
+    End Sub
+
 End Class

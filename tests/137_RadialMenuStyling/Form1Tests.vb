@@ -57,6 +57,23 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub ColourSetInTheGrid_ShowsOnTheMenu()
+        Using form As New Form1()
+            form.Show()
+            Find(Of UltraComboEditor)(form, "ultraComboSelectAnElement").SelectedIndex = 5
+            Dim grid = Find(Of PropertyGrid)(form, "PropertyGrid1")
+            Assert.Same(form.UltraRadialMenu1.MenuSettings.InnerRingAppearance, grid.SelectedObject)
+            DirectCast(grid.SelectedObject, Infragistics.Win.Appearance).BackColor = Color.Yellow
+            Dim menuControl = DirectCast(GetType(UltraRadialMenu).GetProperty("RadialMenuForm", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(form.UltraRadialMenu1, Nothing), Control)
+            Using picture As New Bitmap(menuControl.Width, menuControl.Height)
+                menuControl.DrawToBitmap(picture, New Rectangle(Point.Empty, picture.Size))
+                ' Inside the inner ring, in the empty wedge right of the top one.
+                Assert.Equal(Color.Yellow.ToArgb(), picture.GetPixel(137, 85).ToArgb())
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ThemeCombo_LoadsTheThemeAndKeepsTheMenuExpanded()
         Using form As New Form1()
             form.Show()

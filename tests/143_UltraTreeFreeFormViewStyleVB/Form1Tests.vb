@@ -99,4 +99,52 @@ Public Class Form1Tests
         End Try
     End Sub
 
+    ' The colour near the top right of the cell's own part (its gradient starts at the top), the tree drawn into a picture.
+    Private Shared Function CellColor(tree As UltraTree, cell As UltraTreeNodeCell) As Color
+        Dim element = tree.UIElement.GetDescendant(GetType(Infragistics.Win.UIElement), cell)
+        Using picture As New Bitmap(tree.Width, tree.Height)
+            tree.DrawToBitmap(picture, New Rectangle(Point.Empty, picture.Size))
+            Return picture.GetPixel(element.Rect.Right - 3, element.Rect.Y + 1)
+        End Using
+    End Function
+
+    Private Shared Sub AssertNear(expected As Color, actual As Color)
+        Assert.True(Math.Abs(CInt(expected.R) - actual.R) + Math.Abs(CInt(expected.G) - actual.G) + Math.Abs(CInt(expected.B) - actual.B) < 40, expected.Name & " <> " & actual.ToString())
+    End Sub
+
+    <Fact>
+    Public Sub Load_PaintsTheCellsInTheColoursOfTheirColumnSets()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim patient = form.treePatients.Nodes(0)
+            AssertNear(Color.Pink, CellColor(form.treePatients, patient.Cells("First Name")))
+            AssertNear(Color.Yellow, CellColor(form.treePatients, patient.Nodes(0).Cells("City")))
+            AssertNear(Color.Chartreuse, CellColor(form.treePatients, patient.Nodes(1).Cells("Blood Type")))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub WideStatsLines_ScrollSidewaysByTheHorizontalBar()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim tree = form.treePatients
+            Dim plan = tree.Nodes(0).Nodes(1).Cells("HealthCare Plan")
+            Assert.True(tree.UIElement.GetDescendant(GetType(Infragistics.Win.UIElement), plan).Rect.Right > tree.ClientSize.Width)
+            Dim bar = tree.UIElement.GetDescendant(GetType(HorizontalScrollbarUIElement))
+            ' A click right of the thumb scrolls a page to the right.
+            Dim click As New MouseEventArgs(MouseButtons.Left, 1, bar.Rect.Right - 3, bar.Rect.Y + bar.Rect.Height \ 2, 0)
+            GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tree, New Object() {click})
+            GetType(Control).GetMethod("OnMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tree, New Object() {click})
+            Assert.True(tree.UIElement.GetDescendant(GetType(Infragistics.Win.UIElement), plan).Rect.Right <= tree.ClientSize.Width)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -63,6 +63,23 @@ Public Class ActivityIndicatorTests
     End Sub
 
     <Fact>
+    Public Sub NumericEditors_RefuseTypedValuesOutsideTheirLimits()
+        Run(Sub(form, indicator)
+                ' Typed text is taken when the editor validates it (on Enter or leaving; reading the value does it too).
+                form.numEditorAnimationSpeed.Text = "500"
+                Assert.Equal(70, form.numEditorAnimationSpeed.Value)
+                Assert.Equal("70", form.numEditorAnimationSpeed.Text)
+                form.numEditorMarqueeWidth.Text = "3"
+                Assert.Equal(70, form.numEditorMarqueeWidth.Value)
+                Assert.Equal(70, indicator.AnimationSpeed)
+                Assert.Equal(70, indicator.MarqueeMarkerWidth)
+                form.numEditorAnimationSpeed.Text = "200"
+                Assert.Equal(200, form.numEditorAnimationSpeed.Value)
+                Assert.Equal(200, indicator.AnimationSpeed)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AppearanceCombo_ShowsThePickedAppearanceAndItsDescription()
         Run(Sub(form, indicator)
                 form.cmbAppearances.SelectedIndex = 1

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Infragistics.Samples
 Imports Infragistics.Win.DataVisualization
 Imports Infragistics.Win.Misc
@@ -11,9 +10,11 @@ Public Class SampleFormTests
         Return DirectCast(form.Controls.Find(name, True).Single(), T)
     End Function
 
-    Private Shared Sub ClickSpinButton(combo As UltraComboEditor, item As SpinButtonItem)
-        Dim handler = DirectCast(GetType(UltraComboEditor).GetField("EditorSpinButtonClick", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(combo), [Delegate])
-        handler.DynamicInvoke(combo, New SpinButtonClickEventArgs() With {.ButtonType = item})
+    Private Const UpArrow As Char = ChrW(&H25B2), DownArrow As Char = ChrW(&H25BC)
+
+    ' Clicks the up or down arrow the combo shows for its spin button.
+    Private Shared Sub ClickSpinArrow(combo As UltraComboEditor, arrow As Char)
+        combo.Controls.OfType(Of Button)().Single(Function(b) b.Text = arrow).PerformClick()
     End Sub
 
     Private Shared Sub Run(test As Action(Of SampleForm))
@@ -75,12 +76,12 @@ Public Class SampleFormTests
     Public Sub SpinButtons_StepThroughTheTypes_AndWrapAtBothEnds()
         Run(Sub(form)
                 Dim type = Find(Of UltraComboEditor)(form, "cboType")
-                ClickSpinButton(type, SpinButtonItem.PreviousItem)
+                ClickSpinArrow(type, DownArrow)
                 Assert.Equal(8, type.SelectedIndex)
                 Assert.IsType(Of UltraQRCodeBarcode)(Shown(form))
-                ClickSpinButton(type, SpinButtonItem.NextItem)
+                ClickSpinArrow(type, UpArrow)
                 Assert.Equal(0, type.SelectedIndex)
-                ClickSpinButton(type, SpinButtonItem.NextItem)
+                ClickSpinArrow(type, UpArrow)
                 Assert.IsType(Of UltraCode128Barcode)(Shown(form))
             End Sub)
     End Sub

@@ -71,4 +71,20 @@ Public Class Form1Tests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ATipShownOverItsLabel_StaysWhileThePointerIsOnTheLabel_AndGoesWhenItLeaves()
+        Run(Sub(form)
+                Dim label = form.lblShowToolTip3
+                Dim leave = GetType(Control).GetMethod("OnMouseLeave", BindingFlags.Instance Or BindingFlags.NonPublic)
+                Cursor.Position = label.PointToScreen(New Point(label.Width \ 2, label.Height \ 2))
+                Hover(label)
+                ' Shown at the label's top-left corner, the tip lies under the pointer: Mono's tip window takes the pointer off the label.
+                leave.Invoke(label, New Object() {EventArgs.Empty})
+                Assert.True(form.ultraToolTipManager1.IsToolTipVisible())
+                Cursor.Position = form.PointToScreen(New Point(form.ClientSize.Width - 2, form.ClientSize.Height - 2))
+                leave.Invoke(label, New Object() {EventArgs.Empty})
+                Assert.False(form.ultraToolTipManager1.IsToolTipVisible())
+            End Sub)
+    End Sub
+
 End Class

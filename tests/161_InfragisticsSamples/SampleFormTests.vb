@@ -1,3 +1,4 @@
+Imports System.Drawing
 Imports Infragistics.Samples
 Imports Infragistics.Win.UltraWinCarousel
 Imports Infragistics.Win.UltraWinEditors
@@ -45,11 +46,32 @@ Public Class SampleFormTests
             End Sub)
     End Sub
 
+    ' The pixels of the colour in the carousel as it paints itself, and the columns they span.
+    Private Shared Function Pixels(carousel As UltraCarousel, color As Color, Optional ByRef span As Integer = 0) As Integer
+        Dim count = 0, left = Integer.MaxValue, right = -1
+        Using bitmap As New Bitmap(carousel.Width, carousel.Height)
+            carousel.DrawToBitmap(bitmap, New Rectangle(Point.Empty, carousel.Size))
+            For y = 0 To bitmap.Height - 1 Step 2
+                For x = 0 To bitmap.Width - 1 Step 2
+                    If bitmap.GetPixel(x, y).ToArgb() = color.ToArgb() Then
+                        count += 1
+                        left = Math.Min(left, x)
+                        right = Math.Max(right, x)
+                    End If
+                Next
+            Next
+        End Using
+        span = right - left
+        Return count
+    End Function
+
     <Fact>
-    Public Sub PathThickness_SetsTheCarouselsPathThickness()
+    Public Sub PathThickness_SetsTheCarouselsPathThickness_AndDrawsThePath()
         Run(Sub(form, carousel)
+                Dim thin = Pixels(carousel, SystemColors.ControlDark)
                 Field(Of UltraNumericEditor)(form, "numPathThickness").Value = 6
                 Assert.Equal(6, carousel.PathThickness)
+                Assert.True(Pixels(carousel, SystemColors.ControlDark) > thin + 100)
             End Sub)
     End Sub
 
@@ -78,6 +100,10 @@ Public Class SampleFormTests
                 Assert.Equal(New Single() {0.5F, 1.0F, 0.5F}, carousel.Path.ScalingStops.Select(Function(s) s.Scaling).ToArray())
                 combo.SelectedIndex = 4
                 Assert.Empty(carousel.Path.ScalingStops)
+                ' Scaled down along the path, the items cover less of the carousel.
+                Dim full = Pixels(carousel, SystemColors.Window)
+                combo.SelectedIndex = 3
+                Assert.True(Pixels(carousel, SystemColors.Window) < full * 3 \ 4)
             End Sub)
     End Sub
 
@@ -95,6 +121,10 @@ Public Class SampleFormTests
                 Assert.Equal(New Single() {0.25F, 1.0F, 0.25F}, carousel.Path.OpacityStops.Select(Function(s) s.Opacity).ToArray())
                 combo.SelectedIndex = 4
                 Assert.Empty(carousel.Path.OpacityStops)
+                ' Faded, the items show less of their own colour.
+                Dim opaque = Pixels(carousel, SystemColors.Window)
+                combo.SelectedIndex = 0
+                Assert.True(Pixels(carousel, SystemColors.Window) < opaque \ 2)
             End Sub)
     End Sub
 
@@ -117,6 +147,12 @@ Public Class SampleFormTests
                 Assert.Equal(New Padding(80), carousel.Path.PathMargin)
                 Assert.Equal(80, CInt(Field(Of UltraNumericEditor)(form, "numPathMarginTop").Value))
                 Assert.Equal(80, CInt(Field(Of UltraNumericEditor)(form, "numPathMarginRight").Value))
+                ' A wider margin draws the items' path narrower.
+                Dim wide = 0, narrow = 0
+                Pixels(carousel, SystemColors.Window, wide)
+                Field(Of UltraNumericEditor)(form, "numPathMarginAll").Value = 150
+                Pixels(carousel, SystemColors.Window, narrow)
+                Assert.True(narrow < wide - 100, wide & " " & narrow)
             End Sub)
     End Sub
 

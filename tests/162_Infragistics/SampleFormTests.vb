@@ -52,6 +52,38 @@ Public Class SampleFormTests
             End Sub)
     End Sub
 
+    ''' <summary>A press (right button: no item click) at the height selects the group whose header is there.</summary>
+    Private Shared Sub Press(bar As UltraExplorerBar, y As Integer)
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(bar, New Object() {New MouseEventArgs(MouseButtons.Right, 1, 20, y, 0)})
+    End Sub
+
+    <Fact>
+    Public Sub StyleCombo_PutsTheLaterHeadersAtTheBottomOrUnderTheItems()
+        Run(Sub(form, bar)
+                Dim combo = Find(Of UltraComboEditor)(form, "cmbStyleOptions")
+                combo.SelectedIndex = 1
+                Press(bar, bar.ClientSize.Height - 5)
+                Assert.Same(bar.Groups(2), bar.SelectedGroup)
+                bar.SelectedGroup = bar.Groups(0)
+                combo.SelectedIndex = 2
+                Press(bar, bar.ClientSize.Height - 5)
+                Assert.Same(bar.Groups(0), bar.SelectedGroup)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TouchButton_MakesTheHeadersAndItemsLower()
+        Run(Sub(form, bar)
+                ' Toolbox style: the Tasks header, its two items, then the Modify and Approve headers.
+                Press(bar, 120)
+                Assert.Same(bar.Groups(1), bar.SelectedGroup)
+                bar.SelectedGroup = bar.Groups(0)
+                Find(Of UltraButton)(form, "btnEnableTouch").PerformClick()
+                Press(bar, 120)
+                Assert.Same(bar.Groups(2), bar.SelectedGroup)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub TouchButton_TogglesTouch_AndNamesTheNextAction()
         Run(Sub(form, bar)
@@ -70,6 +102,8 @@ Public Class SampleFormTests
     Public Sub ClickingAnItem_ShowsWhichItemWasClicked()
         Run(Sub(form, bar)
                 bar.SelectedGroup = bar.Groups(0)
+                ' The navigation pane style lists the selected group's items at the top.
+                bar.Style = UltraExplorerBarStyle.OutlookNavigationPane
                 Dim message As Form = Nothing
                 Dim closeWhenShown As EventHandler = Nothing
                 closeWhenShown = Sub(s, e)

@@ -44,7 +44,7 @@ Public Class FormulaBuilderAtRunTimeTests
     ' Presses the summary button at the right end of the last column's header.
     Private Shared Sub PressSummaryButtonOfLastColumn(grid As UltraGrid)
         Dim onMouseDown = GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic)
-        onMouseDown.Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, grid.ClientSize.Width - 4, 4, 0)})
+        onMouseDown.Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, grid.ClientSize.Width - 12, 4, 0)})
     End Sub
 
     <Fact>

@@ -80,4 +80,24 @@ Public Class EmployeeViewFormTests
             End Sub)
     End Sub
 
+    Private Shared Sub Raise(control As Control, method As String, e As MouseEventArgs)
+        GetType(Control).GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {GetType(MouseEventArgs)}, Nothing).Invoke(control, {e})
+    End Sub
+
+    <Fact>
+    Public Sub DraggingACaption_OntoTheDetailsArea_DocksThePaneThere()
+        Run(Sub(form)
+                Dim employees = form.ultraDockManager1.PaneFromControl(form.ultraTreeList)
+                Dim details = form.ultraDockManager1.PaneFromControl(form.ultraGrid1).DockAreaPane
+                Dim window = employees.DockableWindow
+                Dim target = window.PointToClient(form.ultraGrid1.PointToScreen(New Point(20, 30)))
+                Raise(window, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 30, 8, 0))
+                Raise(window, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 60, 40, 0))
+                Raise(window, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, target.X, target.Y, 0))
+                ' Mono reports a captured release outside the window at a wrong place.
+                Raise(window, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, target.X, -1, 0))
+                Assert.Same(details, employees.DockAreaPane)
+            End Sub)
+    End Sub
+
 End Class

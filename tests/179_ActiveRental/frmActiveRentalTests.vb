@@ -59,6 +59,22 @@ Public Class frmActiveRentalTests
     End Sub
 
     <Fact>
+    Public Sub ClicksAlongTheHorizontalServicesBar_ReachEveryServiceSideBySide()
+        Run(Sub(form)
+                Dim bar = form.ulbServices
+                Dim clicked As New List(Of String)
+                AddHandler bar.ItemSelected, Sub(s, e) If Not clicked.Contains(e.Item.Key) Then clicked.Add(e.Item.Key)
+                ' Left of the first item is the Services strip, at the right end the Locations strip.
+                For x = 24 To bar.Width - 24 Step 5
+                    If clicked.Contains("Fuel") Then Exit For
+                    GetType(UltraListBar).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(bar, {New MouseEventArgs(MouseButtons.Left, 1, x, bar.Height \ 2, 0)})
+                Next
+                Assert.Equal({"Rent", "Feedback", "Service", "Fuel"}, clicked.ToArray())
+                Assert.Contains("fuel", form.rtbContent.Text.ToLower())
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SelectingFuel_RemovesSubmit()
         Run(Sub(form)
                 Dim services = form.ulbServices.Groups("Services")

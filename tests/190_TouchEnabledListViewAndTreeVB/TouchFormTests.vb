@@ -43,7 +43,7 @@ Public Class TouchFormTests
                 Assert.NotNull(first.Appearance.Image)
                 Assert.True(form.UltraListView1.Items.Count >= folders.Length)
                 Assert.IsType(Of List(Of Infragistics.Extension.Models.LibraryCategory))(form.UltraTree1.DataSource)
-                Assert.Equal(UltraListViewStyle.List, form.UltraListView1.View)
+                Assert.Equal(UltraListViewStyle.Icons, form.UltraListView1.View)
             End Sub)
     End Sub
 
@@ -60,9 +60,27 @@ Public Class TouchFormTests
     End Sub
 
     <Fact>
+    Public Sub EnableTouch_MakesTheItemsAndNodesSmaller_ThenLargerAgain()
+        Run(Sub(form)
+                Dim item = Function() form.UltraListView1.Items(1).UIElement.Rect
+                Dim touchItem = item()
+                form.btnEnableTouch.PerformClick()
+                Assert.True(item().Width < touchItem.Width)
+                Dim tabs = Find(Of Infragistics.Win.UltraWinTabControl.UltraTabControl)(form, "UltraTabControl1")
+                tabs.SelectedTab = tabs.Tabs(1)
+                form.UltraTree1.Refresh()
+                Dim nodeTop = form.UltraTree1.Nodes(1).Bounds.Top
+                form.btnEnableTouch.PerformClick()
+                form.UltraTree1.Refresh()
+                Assert.True(form.UltraTree1.Nodes(1).Bounds.Top > nodeTop)
+                Assert.Equal(touchItem, item())
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ListViewStyleAndCheckBoxes_SetTheListView()
         Run(Sub(form)
-                Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(form, "UltraComboEditor_UltraListViewStyle").SelectedIndex = 2
+                Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(form, "UltraComboEditor_UltraListViewStyle").SelectedIndex = 0
                 Assert.Equal(UltraListViewStyle.Details, form.UltraListView1.View)
                 Find(Of Infragistics.Win.UltraWinEditors.UltraCheckEditor)(form, "UltraCheckEditor_EnableCheckboxes").Checked = True
                 Assert.Equal(CheckBoxStyle.CheckBox, form.UltraListView1.ViewSettingsDetails.CheckBoxStyle)
@@ -77,7 +95,7 @@ Public Class TouchFormTests
         Run(Sub(form)
                 Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(form, "UltraComboEditor_UltraTreeViewStyle").SelectedIndex = 2
                 Assert.Equal(ViewStyle.OutlookExpress, form.UltraTree1.ViewStyle)
-                Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(form, "UltraComboEditor_UltraTreeNodeStyle").SelectedIndex = 2
+                Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(form, "UltraComboEditor_UltraTreeNodeStyle").SelectedIndex = 1
                 Assert.Equal(NodeStyle.CheckBox, form.UltraTree1.Override.NodeStyle)
             End Sub)
     End Sub

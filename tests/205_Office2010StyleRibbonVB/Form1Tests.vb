@@ -153,15 +153,42 @@ Public Class Form1Tests
         End Try
     End Sub
 
+    ''' <summary>The ribbon's File button drops its menu down, the calendar (the content the handler picks) shown beside it.</summary>
     <Fact>
-    Public Sub DisplayButton_DropsTheMenuDownOnTheCalendarContent()
+    Public Sub DisplayButton_ShowsTheMenuWithTheCalendarContent()
         Dim form = Shown()
         Try
             form.btnDisplayAppMenu2010.PerformClick()
-            Dim menu = form.UltraToolbarsManager1.Ribbon.ApplicationMenu2010
-            Assert.Same(form.UltraToolbarsManager1.Tools("PopupContainerControlTool"), menu.ActiveContentTool)
+            Application.DoEvents()
+            Dim content = form.UltraToolbarsManager1.Tools("PopupContainerControlTool")
+            Assert.Same(content, form.UltraToolbarsManager1.Ribbon.ApplicationMenu2010.ActiveContentTool)
+            Dim button = DirectCast(ShownItem(form, "File"), ToolStripDropDownButton)
+            Assert.True(button.DropDown.Visible)
+            Dim item = DirectCast(button.DropDownItems.Cast(Of ToolStripItem)().Single(Function(i) i.Text = content.SharedProps.Caption), ToolStripMenuItem)
+            Assert.True(item.DropDown.Visible)
+            Assert.IsType(Of Infragistics.Win.UltraWinSchedule.UltraMonthViewMulti)(DirectCast(item.DropDownItems(0), ToolStripControlHost).Control)
         Finally
             form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ColorScheme_AndFileButtonAppearance_ShowOnTheRibbon()
+        Dim form = Shown()
+        Dim scheme = Office2010ColorTable.ColorScheme
+        Try
+            Dim view = form._Form1_Toolbars_Dock_Area_Top.Controls.Cast(Of Control)().Single(Function(c) c.GetType().Name = "RibbonView")
+            form.cboColorScheme.Value = Office2010ColorScheme.Silver
+            ' (The ribbon takes changes up while the application is idle.)
+            Application.RaiseIdle(EventArgs.Empty)
+            Assert.Equal(Color.FromArgb(233, 237, 241).ToArgb(), view.BackColor.ToArgb())
+            ' The appearance the grid shows, changed there, shows on the file menu button.
+            DirectCast(form.pgFileMenuBtnApp.SelectedObject, AppearanceBase).BackColor = Color.Red
+            Application.RaiseIdle(EventArgs.Empty)
+            Assert.Equal(Color.Red, ShownItem(view, "File").BackColor)
+        Finally
+            form.Close()
+            Office2010ColorTable.ColorScheme = scheme
         End Try
     End Sub
 

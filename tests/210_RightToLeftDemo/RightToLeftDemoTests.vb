@@ -41,6 +41,23 @@ Public Class RightToLeftDemoTests
     End Sub
 
     <Fact>
+    Public Sub DirectionYes_DrawsTheProgressBarsFillFromTheRight()
+        Dim bar = Find(Of Infragistics.Win.UltraWinProgressBar.UltraProgressBar)("ultraProgressBar1")
+        Dim fillAt = Function(x As Integer) As Boolean
+                         Using image As New Bitmap(bar.Width, bar.Height)
+                             bar.DrawToBitmap(image, New Rectangle(Point.Empty, bar.Size))
+                             Return image.GetPixel(x, 3).ToArgb() = SystemColors.Highlight.ToArgb()
+                         End Using
+                     End Function
+        ' Value 20 of 100: a fifth of the bar is filled, at the left.
+        Assert.True(fillAt(5))
+        Assert.False(fillAt(bar.Width - 5))
+        Find(Of UltraOptionSet)("osRtl").CheckedIndex = 0
+        Assert.False(fillAt(5))
+        Assert.True(fillAt(bar.Width - 5))
+    End Sub
+
+    <Fact>
     Public Sub HoverButtons_SwitchTheDirectionOfTheEnteredBoxsControl()
         Dim box = Find(Of UltraGroupBox)("ultraGroupBox19")
         Dim hoverPanel = Find(Of UltraPanel)("hoverPanel")

@@ -138,6 +138,27 @@ Public Class StockWatcherTests
     End Sub
 
     <Fact>
+    Public Sub AlertWindow_ShowsTheQuote_AndItsNoMoreButtonStopsWatching()
+        Using proxy As New FakeQuoteProxy()
+            Dim form = Started(proxy)
+            Try
+                Dim info = OpenWindows(AlertOf(StockWatcherTests.Watcher(form))).Single()
+                Dim window = DirectCast(info.DesktopAlertWindow, Form)
+                Assert.True(window.Visible)
+                Assert.Contains(window.Controls.OfType(Of Label)(), Function(l) l.Text.Contains("Microsoft Corporation (MSFT)"))
+                Assert.Equal({"no_more", "data_history"}, window.Controls.OfType(Of Button)().Select(Function(b) b.Text).ToArray())
+                window.Controls.OfType(Of Button)().Single(Function(b) b.Text = "no_more").PerformClick()
+                Assert.Null(StockWatcherTests.Watcher(form))
+                Assert.Equal("Start", StartStop(form).Text)
+                Assert.True(window.IsDisposed)
+            Finally
+                form.StopMe()
+                form.Close()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NoMoreButton_StopsTheWatcherAndTheForm()
         Using proxy As New FakeQuoteProxy()
             Dim form = Started(proxy)

@@ -187,4 +187,31 @@ Public Class GanttViewPrintDemoTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub PrintPreview_ShowsThePrintedTasksOnItsPage()
+        Dim form = GanttViewPrintDemoTests.Shown()
+        Dim label As String = Nothing
+        Dim inked As Boolean = False
+        Dim closer As New Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    Dim preview = Application.OpenForms.OfType(Of UltraPrintPreviewDialog)().FirstOrDefault()
+                                    If preview Is Nothing OrElse Not preview.Visible Then Return
+                                    closer.Stop()
+                                    label = preview.Controls.OfType(Of ToolStrip)().Single().Items.OfType(Of ToolStripLabel)().Last().Text
+                                    Dim page = DirectCast(preview.Controls.OfType(Of Panel)().Single().Controls.OfType(Of PictureBox)().Single().Image, Bitmap)
+                                    ' The first task line ("Root Task ...") starts at the top margin.
+                                    inked = Enumerable.Range(100, 200).Any(Function(x) Enumerable.Range(100, 15).Any(Function(y) page.GetPixel(x, y).GetBrightness() < 0.5F))
+                                    preview.Close()
+                                End Sub
+        Try
+            closer.Start()
+            Part(Of Button)(form, "btnPrintPreview").PerformClick()
+            Assert.Equal("Page 1 of 1", label)
+            Assert.True(inked)
+        Finally
+            closer.Stop()
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -27,7 +27,7 @@ Public Class SampleFormTests
 
             nodeStyles.CheckedIndex = 2
             viewStyles.CheckedIndex = 2
-            Assert.Equal(NodeStyle.CheckBox, tree.Override.NodeStyle)
+            Assert.Equal(NodeStyle.CheckBoxTriState, tree.Override.NodeStyle)
             Assert.Equal(ViewStyle.OutlookExpress, tree.ViewStyle)
 
             Find(Of UltraButton)(form, "btnReset").PerformClick()
@@ -49,7 +49,7 @@ Public Class SampleFormTests
             Dim tree = Find(Of UltraTree)(form, "ultraTree1")
             Dim redrawn = False
             AddHandler tree.Invalidated, Sub(s, e) redrawn = True
-            Find(Of UltraOptionSet)(form, "osViewStyle").CheckedIndex = 3
+            Find(Of UltraOptionSet)(form, "osViewStyle").CheckedIndex = ViewStyle.FreeForm
             Assert.True(redrawn)
             Dim label = DirectCast(tree.UIElement.GetDescendant(GetType(NodeTextUIElement)), NodeTextUIElement)
             Assert.Equal("Name: Fiction", label.Text)

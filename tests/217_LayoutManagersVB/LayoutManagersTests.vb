@@ -29,6 +29,27 @@ Public Class LayoutManagersTests
     End Sub
 
     <Fact>
+    Public Sub TwoSamples_ShowAsTabs_AndClickingTheFirstTabBringsItForward()
+        Dim main As New MainDialog()
+        Try
+            main.Show()
+            Application.DoEvents()
+            main.explLayoutManagers.Groups(0).Items(0).Checked = True
+            main.explLayoutManagers.Groups(0).Items(1).Checked = True
+            Dim strip = main.Controls.Cast(Of Control)().Single(Function(c) c.GetType().Name = "MdiTabGroupStrip")
+            Dim vertical = main.MdiChildren.OfType(Of FlowLayoutVerticalDialog)().Single()
+            Assert.NotSame(vertical, main.ActiveMdiChild)
+            Dim press = GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            press.Invoke(strip, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 10, strip.Height \ 2, 0)})
+            Assert.Same(vertical, main.ActiveMdiChild)
+            Assert.Equal(FormBorderStyle.None, vertical.FormBorderStyle)
+            Assert.Equal(strip.Width, vertical.Width)
+        Finally
+            main.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub HorizontalFlow_WrapAndAlignmentControlsSetTheManager()
         Dim dialog As New FlowLayoutHorizontalDialog()
         Try

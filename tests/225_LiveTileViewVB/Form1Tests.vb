@@ -98,11 +98,35 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub ResolutionList_SetsTheResolutionScale()
+    Public Sub ResolutionList_SetsTheResolutionScale_AndSizesTheTiles()
         form.ultraComboTileResolution.Value = "180"
         Assert.Equal(ResolutionScale.Percent180, form.UltraLiveTileView1.ResolutionScale)
+        Assert.Equal(New Size(270, 270), TileRect(Samples.Tiles("Google Chrome")).Size)
         form.ultraComboTileResolution.Value = "80"
         Assert.Equal(ResolutionScale.Percent80, form.UltraLiveTileView1.ResolutionScale)
+        Assert.Equal(New Size(248, 120), TileRect(Samples.Tiles("Tile Samples_Wide_8")).Size)
+    End Sub
+
+    ' Where the view shows the tile (its tile element).
+    Private Function TileRect(tile As TileBase) As Rectangle
+        Return form.UltraLiveTileView1.UIElement.ChildElements.Cast(Of UIElements.TileUIElement)().Single(Function(e) e.Tile Is tile).Rect
+    End Function
+
+    <Fact>
+    Public Sub ZoomButton_CollapsesTheView_AndAClickOnATileExpandsIt()
+        Dim view = form.UltraLiveTileView1
+        Dim changes = 0
+        AddHandler view.ExpandedStateChanged, Sub(sender, e) changes += 1
+        Dim medium = TileRect(Samples.Tiles("Google Chrome")).Size
+        ' The zoom button sits in the view's bottom right corner.
+        Dim click = GetType(Control).GetMethod("OnMouseClick", Instance)
+        click.Invoke(view, {New MouseEventArgs(MouseButtons.Left, 1, view.ClientSize.Width - 12, view.ClientSize.Height - 12, 0)})
+        Assert.False(view.Expanded)
+        Dim collapsed = TileRect(Samples.Tiles("Google Chrome"))
+        Assert.True(collapsed.Width < medium.Width \ 2)
+        click.Invoke(view, {New MouseEventArgs(MouseButtons.Left, 1, collapsed.X + 1, collapsed.Y + 1, 0)})
+        Assert.True(view.Expanded)
+        Assert.Equal(2, changes)
     End Sub
 
     <Fact>

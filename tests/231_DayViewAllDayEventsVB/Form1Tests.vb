@@ -52,9 +52,34 @@ Public Class Form1Tests
             ' The slots start below the 20 pixel day headers and the 100 pixel area.
             Dim firstSlotRow = Enumerable.Range(0, form.dayView.Height).First(Function(y) form.dayView.DateTimeFromPoint(New Point(form.dayView.Width \ 2, y)).HasValue)
             Assert.Equal(120, firstSlotRow)
-            Dim bar = form.dayView.Controls.OfType(Of VScrollBar)().Single()
+            Dim bar = form.dayView.Controls.OfType(Of VScrollBar)().OrderBy(Function(b) b.Top).First() ' the all-day area's bar, above the slots' one
             Assert.True(bar.Visible)
             Assert.Equal(14, bar.Maximum)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ScrollBarDownArrow_MovesTheEventsALine_AndTheViewPaintsItOnce()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            form.UltraComboEditor_Scrolling.SelectedIndex = 2
+            form.dayView.Refresh()
+            Dim bar = form.dayView.Controls.OfType(Of VScrollBar)().OrderBy(Function(b) b.Top).First() ' the all-day area's bar, above the slots' one
+            Dim paints = 0
+            AddHandler form.dayView.Paint, Sub(s, e) paints += 1
+            Dim press = GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            Dim release = GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            press.Invoke(bar, {New MouseEventArgs(MouseButtons.Left, 1, bar.Width \ 2, bar.Height - 3, 0)})
+            release.Invoke(bar, {New MouseEventArgs(MouseButtons.Left, 1, bar.Width \ 2, bar.Height - 3, 0)})
+            Dim until = DateTime.Now.AddMilliseconds(500)
+            While DateTime.Now < until
+                Application.DoEvents()
+            End While
+            Assert.Equal(1, bar.Value)
+            Assert.InRange(paints, 1, 3)
         Finally
             form.Close()
         End Try

@@ -79,4 +79,26 @@ Public Class SamplesFormTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ResetButton_ShowsItsCaption_ThoughOnly21PixelsHigh()
+        Dim form As New SamplesForm()
+        Try
+            form.Show()
+            Dim button = Find(Of UltraButton)(form, "btnResetToOriginalValues")
+            Assert.Equal(21, button.Height)
+            Using face As New Bitmap(button.Width, button.Height)
+                button.DrawToBitmap(face, button.ClientRectangle)
+                Dim dark = 0
+                For x = 4 To face.Width - 5
+                    For y = 4 To face.Height - 5
+                        If face.GetPixel(x, y).GetBrightness() < 0.3 Then dark += 1
+                    Next
+                Next
+                Assert.True(dark > 20, "no text drawn on the button's face")
+            End Using
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -77,14 +77,41 @@ Public Class FrmMainTests
                 Dim solid = fillOf("B3").PatternFill
                 Assert.Equal(Color.LightBlue.ToArgb().ToString("X8"), solid.ForegroundColor.Rgb.Value)
                 Assert.Equal(0.5, solid.ForegroundColor.Tint.Value, 6)
+                ' The pattern block's style is Solid at first: it shows its background color.
                 Dim pattern = fillOf("A5").PatternFill
-                Assert.Equal(Color.YellowGreen.ToArgb().ToString("X8"), pattern.ForegroundColor.Rgb.Value)
-                Assert.Equal(Color.DarkOrange.ToArgb().ToString("X8"), pattern.BackgroundColor.Rgb.Value)
+                Assert.Equal(Color.DarkOrange.ToArgb().ToString("X8"), pattern.ForegroundColor.Rgb.Value)
                 Dim gradient = fillOf("B9").GradientFill
                 Assert.Equal(45.0, gradient.Degree.Value)
                 Assert.Equal(Color.PaleGreen.ToArgb().ToString("X8"), gradient.Elements(Of DocumentFormat.OpenXml.Spreadsheet.GradientStop)().Last().Color.Rgb.Value)
                 Assert.Equal(96 / 7, part.Worksheet.GetFirstChild(Of DocumentFormat.OpenXml.Spreadsheet.SheetFormatProperties)().DefaultColumnWidth.Value, 2)
                 Assert.Empty(New DocumentFormat.OpenXml.Validation.OpenXmlValidator().Validate(document))
+            End Using
+        Finally
+            form.Close()
+            IO.File.Delete(path)
+        End Try
+    End Sub
+
+    ''' <summary>A pattern picked in the list is written with its pattern color over its background color.</summary>
+    <Fact>
+    Public Sub Generate_WritesThePatternPicked()
+        Dim form As New frmMain()
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "234_pattern.xlsx")
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim styles = Find(Of UltraComboEditor)(form, "cboPatternStyle")
+            styles.SelectedIndex = styles.Items.Cast(Of Infragistics.Win.ValueListItem)().ToList().FindIndex(Function(i) i.DisplayText = "DarkTrellis")
+            Generate(form).Workbook.Save(path)
+
+            Using document = DocumentFormat.OpenXml.Packaging.SpreadsheetDocument.Open(path, False)
+                Dim cell = document.WorkbookPart.WorksheetParts.Single().Worksheet.Descendants(Of DocumentFormat.OpenXml.Spreadsheet.Cell)().Single(Function(c) c.CellReference.Value = "B6")
+                Dim stylesheet = document.WorkbookPart.WorkbookStylesPart.Stylesheet
+                Dim format = DirectCast(stylesheet.CellFormats.ChildElements(CInt(cell.StyleIndex.Value)), DocumentFormat.OpenXml.Spreadsheet.CellFormat)
+                Dim pattern = DirectCast(stylesheet.Fills.ChildElements(CInt(format.FillId.Value)), DocumentFormat.OpenXml.Spreadsheet.Fill).PatternFill
+                Assert.Equal(DocumentFormat.OpenXml.Spreadsheet.PatternValues.DarkTrellis, pattern.PatternType.Value)
+                Assert.Equal(Color.YellowGreen.ToArgb().ToString("X8"), pattern.ForegroundColor.Rgb.Value)
+                Assert.Equal(Color.DarkOrange.ToArgb().ToString("X8"), pattern.BackgroundColor.Rgb.Value)
             End Using
         Finally
             form.Close()

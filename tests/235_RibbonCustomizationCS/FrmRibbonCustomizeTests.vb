@@ -128,4 +128,41 @@ Public Class FrmRibbonCustomizeTests
         Assert.Equal(2, dialogTabs.Tabs.Count)
     End Sub
 
+    ''' <summary>The controls under the control, all levels.</summary>
+    Private Shared Function All(root As Control) As Control()
+        Return root.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(All(c))).ToArray()
+    End Function
+
+    ''' <summary>The items the strips under the control show.</summary>
+    Private Shared Function ShownItems(root As Control) As ToolStripItem()
+        Return All(root).OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)()).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub CustomizeTheRibbon_FromItsMenu_HidesATab_AndAddsATool()
+        Dim ribbonArea = Part(Of Control)("_frmRibbonCustomize_Toolbars_Dock_Area_Top")
+        Dim tabs = ShownItems(ribbonArea).First(Function(i) i.Text = Manager.Ribbon.Tabs("Home").Caption).Owner
+        tabs.ContextMenuStrip.Show(tabs, New Drawing.Point(5, 5))
+        Dim customize = tabs.ContextMenuStrip.Items.Cast(Of ToolStripItem)().Single(Function(i) i.Text = "Customize the Ribbon...")
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   Dim dialog = Application.OpenForms.OfType(Of RibbonCustomizationDialog)().FirstOrDefault()
+                                   If dialog Is Nothing Then Return
+                                   timer.Stop()
+                                   Dim control = All(dialog).OfType(Of RibbonCustomizationControl)().Single()
+                                   Dim tree = All(control).OfType(Of TreeView)().Single()
+                                   tree.Nodes("ResizingDemo").Checked = False
+                                   tree.SelectedNode = tree.Nodes("Home").Nodes("Font")
+                                   All(control).OfType(Of ListBox)().Single().SelectedItem = Manager.Tools("Cut").SharedProps.Caption
+                                   All(control).OfType(Of Button)().First(Function(b) b.Text = "Add >>").PerformClick()
+                                   dialog.DialogResult = DialogResult.OK
+                               End Sub
+        timer.Start()
+        customize.PerformClick()
+        timer.Dispose()
+        Application.DoEvents()
+        Assert.DoesNotContain(ShownItems(ribbonArea), Function(i) i.Text = Manager.Ribbon.Tabs("ResizingDemo").Caption)
+        Assert.Equal({"Bold", "Italic", "Underline", "Cut"}, Manager.Ribbon.Tabs("Home").Groups("Font").Tools.Select(Function(t) t.Key).ToArray())
+    End Sub
+
 End Class

@@ -116,4 +116,47 @@ Public Class FrmAutoCompleteModeTests
         End Try
     End Sub
 
+    Private Shared Sub KeyDown(control As Control, key As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, New Object() {New KeyEventArgs(key)})
+    End Sub
+
+    <Fact>
+    Public Sub WithoutAutoComplete_AKeyInTheComboEditorLeavesTheCaretAfterThePickedFruit()
+        Dim form As New frmAutoCompleteMode()
+        Try
+            form.Show()
+            Find(Of RadioButton)(form, "radioModeNone").Checked = True
+            Dim editor = Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(form, "ultraComboEditor1")
+            editor.Focus()
+            editor.SelectedIndex = 1
+            editor.Select(7, 0)
+            KeyDown(editor, Keys.M)
+            Assert.Equal("Apricot", editor.Text)
+            Assert.Equal(7, editor.SelectionStart)
+            Assert.Equal(0, editor.SelectionLength)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CtrlAInTheCombo_SelectsItsText_SoTypingReplacesIt()
+        Dim form As New frmAutoCompleteMode()
+        Try
+            form.Show()
+            Find(Of RadioButton)(form, "radioModeNone").Checked = True
+            Dim combo = Find(Of Infragistics.Win.UltraWinGrid.UltraCombo)(form, "ultraCombo1")
+            combo.Focus()
+            Type(combo, "lem")
+            KeyDown(combo, Keys.Control Or Keys.A)
+            Type(combo, "fig")
+            Assert.Equal("fig", combo.Text)
+            KeyDown(combo, Keys.Shift Or Keys.Home)
+            Type(combo, "k")
+            Assert.Equal("k", combo.Text)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

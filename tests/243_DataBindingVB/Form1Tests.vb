@@ -45,6 +45,33 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub DoubleClickingTheAddRowAndTyping_AddsAnAppointment()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = form.AppointmentGrid
+            Dim cell = grid.Rows.TemplateAddRow.Cells("Subject").GetUIElement(Nothing, Nothing).Rect
+            Dim mouseDown = GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            mouseDown.Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, cell.X + 5, cell.Y + 5, 0)})
+            Dim editor = grid.Controls.OfType(Of TextBox)().Single()
+            mouseDown.Invoke(editor, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+            Application.DoEvents()
+            Assert.Same(grid.Rows.TemplateAddRow, grid.ActiveRow)
+
+            editor.Text = "Lunch"
+            grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
+
+            Assert.Equal(201, grid.Rows.Count)
+            Assert.Equal("Lunch", grid.ActiveRow.Cells("Subject").Value)
+            Assert.Equal(201, form.ultraCalendarInfo1.Appointments.Count)
+            Assert.Equal("Lunch", form.ultraCalendarInfo1.Appointments(200).Subject)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SelectingAnAppointment_MovesTheGridToItsRow()
         Dim form As New Form1()
         Try

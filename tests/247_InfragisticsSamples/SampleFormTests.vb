@@ -53,8 +53,28 @@ Public Class SampleFormTests
         End Try
     End Sub
 
-    ' The print button opens the print preview, which under Mono needs an installed printer
-    ' (it shows "No printers are installed" otherwise); the page it previews is the handler below.
+    <Fact>
+    Public Sub PrintQrCode_PreviewsThePageWithTheQrCodeImage()
+        Dim form As New SampleForm()
+        Try
+            form.Show()
+            Dim qr = Find(Of Control)(form, "qrBarcode")
+            qr.BackColor = Color.Red
+            Dim label As String = Nothing
+            Dim middle As Color
+            ClickAndAnswer(form, "btnPrintBarcode",
+                           Sub(dialog)
+                               label = dialog.Controls.OfType(Of ToolStrip)().Single().Items.OfType(Of ToolStripLabel)().Last().Text
+                               Dim page = DirectCast(dialog.Controls.OfType(Of Panel)().Single().Controls.OfType(Of PictureBox)().Single().Image, Bitmap)
+                               middle = page.GetPixel(qr.Width \ 2, qr.Height \ 2)
+                               dialog.Close()
+                           End Sub)
+            Assert.Equal("Page 1 of 1", label)
+            Assert.Equal(Color.Red.ToArgb(), middle.ToArgb())
+        Finally
+            form.Close()
+        End Try
+    End Sub
 
     <Fact>
     Public Sub PrintPage_DrawsTheQrCodeImageAtThePageCorner()

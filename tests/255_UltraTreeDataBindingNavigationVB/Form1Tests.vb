@@ -79,4 +79,39 @@ Public Class Form1Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ChoosingAFlight_ShowsItsPassengers_AndMovesTheCurrentPassenger()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Assert.Equal("Bob Davis", form.ultraTreePassengers.Nodes(0).Text)
+            ' Cape Canaveral's second flight (6).
+            form.ultraTreeFlights.ActiveNode = form.ultraTreeFlights.Nodes(0).Nodes(1)
+            Assert.Equal(4, form.ultraTreePassengers.Nodes.Count)
+            Assert.Equal("Frank Harris", form.ultraTreePassengers.Nodes(0).Text)
+            Assert.Equal("T1021", form.txtTicket.Text)
+            ' A spaceport: its first flight's passengers (Orbital Station's flight 4).
+            form.ultraTreeFlights.ActiveNode = form.ultraTreeFlights.Nodes(4)
+            Assert.Equal("T1013", form.txtTicket.Text)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingAPassenger_ShowsThemInTheEditors()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            form.ultraTreePassengers.ActiveNode = form.ultraTreePassengers.Nodes(2)
+            Assert.Equal("David", form.txtFirstName.Text)
+            Assert.Equal("Baker", form.txtLastName.Text)
+            Assert.Equal("T1003", form.txtTicket.Text)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

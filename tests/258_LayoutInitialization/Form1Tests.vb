@@ -19,4 +19,23 @@ Public Class Form1Tests
         End Try
     End Sub
 
+    ' The customers' layout gives the headers two lines, so the two-line Postal Code caption shows in full.
+    <Fact>
+    Public Sub CustomersButton_ShowsTheCustomersUnderTwoLineHeaders()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            form.Button1.PerformClick()
+            Dim band As Infragistics.Win.UltraWinGrid.UltraGridBand = form.UltraGrid1.DisplayLayout.Bands(0)
+            Assert.Equal(20, form.UltraGrid1.Rows.Count)
+            Assert.True(band.Columns("Phone").Hidden)
+            Dim header As System.Drawing.Rectangle = band.Columns("PostalCode").Header.GetUIElement().Rect
+            Dim cell As System.Drawing.Rectangle = form.UltraGrid1.Rows(0).Cells("PostalCode").GetUIElement(Nothing, Nothing).Rect
+            Assert.Equal(2 * cell.Height, header.Height)
+            Assert.Equal(header.Bottom, cell.Top)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -103,6 +103,25 @@ Public Class SampleFormTests
     End Sub
 
     <Fact>
+    Public Sub SpinCheckBox_ShowsSpinButtonsAtTheDateEditorsRight()
+        Dim form As New SampleForm()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim editor = Find(Of UltraDateTimeEditor)(form, "ultraDateTimeEditor")
+            ' The spin buttons are a control of their own inside the editor, right of its middle.
+            Dim spin = Function() editor.Controls.Cast(Of Control)().Count(Function(c) c.Left > editor.Width \ 2 AndAlso c.Width > 0)
+            Assert.Equal(0, spin())
+            Find(Of UltraCheckEditor)(form, "chkAddSpinButton").Checked = True
+            Assert.Equal(1, spin())
+            Find(Of UltraCheckEditor)(form, "chkAddSpinButton").Checked = False
+            Assert.Equal(0, spin())
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PickingAFont_ShowsItsLabelInThatFont()
         Dim form As New SampleForm()
         Try

@@ -70,6 +70,44 @@ Public Class FrmMortgageCalculatorTests
     End Sub
 
     <Fact>
+    Public Sub ValuesOutsideTheColumnLimits_AreRefusedWithTheGridsDataError()
+        Dim form As New frmMortgageCalculator()
+        Dim errors As New List(Of String)
+        Dim boxes As Integer = 0
+        Dim timer As New Timer() With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form).ToList()
+                                       boxes += 1
+                                       box.Close()
+                                   Next
+                               End Sub
+        Try
+            form.Show()
+            AddHandler form.grdCalcPayment.Error, Sub(s, e)
+                                                      Assert.Equal(ErrorType.Data, e.ErrorType)
+                                                      errors.Add(e.ErrorText)
+                                                  End Sub
+            timer.Start()
+            Dim row = form.grdCalcPayment.Rows(0)
+            TypeInto(form.grdCalcPayment, row.Cells("Term"), "150")
+            TypeInto(form.grdCalcPayment, row.Cells("Principal"), "-5000")
+            TypeInto(form.grdCalcPayment, row.Cells("Rate"), "0")
+            Assert.Equal(15, CInt(row.Cells("Term").Value))
+            Assert.Equal(100000D, CDec(row.Cells("Principal").Value))
+            Assert.Equal(6.5D, CDec(row.Cells("Rate").Value))
+            Assert.Equal(3, errors.Count)
+            Assert.Contains("100", errors(0))
+            Assert.Equal(3, boxes)
+            ' A term within the limits is taken.
+            TypeInto(form.grdCalcPayment, row.Cells("Term"), "100")
+            Assert.Equal(100, CInt(row.Cells("Term").Value))
+        Finally
+            timer.Dispose()
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CalculateSchedule_ListsEveryPaymentUntilThePrincipalIsPaid()
         Dim form As New frmMortgageCalculator()
         Try

@@ -97,20 +97,47 @@ Public Class MainDialogTests
     Public Sub SelectingARibbonTab_ShowsItsPage_AndIsLogged()
         Shown(form._Form1_Toolbars_Dock_Area_Top, Manager.Ribbon.Tabs("Vertical Groups").Caption).PerformClick()
         Assert.Equal("Vertical Groups", form.ultraTabControl1.SelectedTab.Key)
-        Assert.StartsWith("AfterRibbonTabSelected", LastLogLine())
-        Assert.Contains(form.lstEvents.Items.Cast(Of String)(), Function(l) l.StartsWith("BeforeRibbonTabSelected"))
+        ' The tab is logged by its name.
+        Assert.Equal("AfterRibbonTabSelected Vertical Groups", LastLogLine())
+        Assert.Contains("BeforeRibbonTabSelected Vertical Groups", form.lstEvents.Items.Cast(Of String)())
     End Sub
 
     <Fact>
     Public Sub ToolClicks_AndGalleryEvents_AreLogged()
         Shown(form._Form1_Toolbars_Dock_Area_Top, Manager.Tools("Bold").SharedProps.Caption).PerformClick()
-        Assert.StartsWith("ToolClick", LastLogLine())
+        ' The tool (and the gallery item) are logged by their names.
+        Assert.Equal("ToolClick Bold", LastLogLine())
 
         GetType(UltraToolbarsManager).GetMethod("ClickGalleryItem", Instance).Invoke(Manager, {Gallery, Gallery.Items("Pie")})
-        Assert.Contains(form.lstEvents.Items.Cast(Of String)(), Function(l) l.StartsWith("GalleryToolItemClick Tool:"))
+        Assert.Contains("GalleryToolItemClick Tool: Chart Types Item:Pie", form.lstEvents.Items.Cast(Of String)())
 
         Gallery.SelectedGroupFilterKey = "Pie"
-        Assert.Equal("GalleryToolFilterChange Tool: " & Gallery.ToString() & " Filter:Pie", LastLogLine())
+        Assert.Equal("GalleryToolFilterChange Tool: Chart Types Filter:Pie", LastLogLine())
+    End Sub
+
+    <Fact>
+    Public Sub GalleryFilterPicked_ShowsOnlyItsGroups_AndAnItemClickedIsLogged()
+        Dim button = DirectCast(Shown(form._Form1_Toolbars_Dock_Area_Top, Manager.Tools("Chart Types").SharedProps.Caption), ToolStripDropDownButton)
+        button.ShowDropDown()
+        Dim filters = DirectCast(button.DropDownItems(0), ToolStripMenuItem)
+        filters.DropDownItems.Cast(Of ToolStripItem)().Single(Function(i) i.Text = "Pie").PerformClick()
+        Application.DoEvents()
+        Assert.Equal("GalleryToolFilterChange Tool: Chart Types Filter:Pie", LastLogLine())
+        Dim shownLabels = DirectCast(button.DropDownItems(1), ToolStripControlHost).Control.Controls.Cast(Of Label)().ToArray()
+        ' The Pie group's caption, then its items.
+        Dim group = Gallery.Groups("Pie")
+        Assert.Equal({group.Text}.Concat(group.Items.Select(Function(k) If(Gallery.Items(k).Title, k))), shownLabels.Select(Function(l) l.Text))
+        GetType(Control).GetMethod("OnClick", Instance).Invoke(shownLabels(1), {EventArgs.Empty})
+        Assert.Equal("GalleryToolItemClick Tool: Chart Types Item:" & group.Items(0), LastLogLine())
+    End Sub
+
+    <Fact>
+    Public Sub RibbonRightClickMenu_IsTheLoggedToolbarList_AndMovesTheQuickAccessToolbar()
+        Dim tabs = Shown(form._Form1_Toolbars_Dock_Area_Top, Manager.Ribbon.Tabs("Home").Caption).Owner
+        tabs.ContextMenuStrip.Show(tabs, New Drawing.Point(5, 5))
+        Assert.Equal("BeforeToolbarListDropdown ", LastLogLine())
+        tabs.ContextMenuStrip.Items.Cast(Of ToolStripItem)().Single(Function(i) i.Text = "Show Quick Access Toolbar Below the Ribbon").PerformClick()
+        Assert.Equal(QuickAccessToolbarLocation.BelowRibbon, Manager.Ribbon.QuickAccessToolbar.Location)
     End Sub
 
 End Class

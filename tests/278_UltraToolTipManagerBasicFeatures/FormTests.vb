@@ -199,4 +199,52 @@ Public Class FormTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub RestingOnTheFirstLabel_ShowsItsTooltipOnlyAfterTheInitialDelay()
+        Run(Sub(form, manager)
+                form.uneInitialDelay.Value = 400
+                Raise(form.lblToolTip, "OnMouseEnter", EventArgs.Empty)
+                Assert.False(manager.IsToolTipVisible())
+                Dim watch = Stopwatch.StartNew()
+                While Not manager.IsToolTipVisible() AndAlso watch.ElapsedMilliseconds < 2000
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(10)
+                End While
+                Assert.True(manager.IsToolTipVisible())
+                Assert.True(watch.ElapsedMilliseconds >= 350)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FormattedTextEditor_TakesTypedMarkup_ForTheFirstLabelsTooltip()
+        Run(Sub(form, manager)
+                Raise(form.fteFormattedToolTipText, "OnClick", EventArgs.Empty)
+                form.fteFormattedToolTipText.Controls.OfType(Of TextBox)().Single().Text = "<b>Typed</b> words"
+                Assert.Equal("<b>Typed</b> words", manager.GetUltraToolTip(form.lblToolTip).ToolTipTextFormatted)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Tooltip_DrawsItsImage_InTheChosenBackAndBorderColours()
+        Run(Sub(form, manager)
+                form.ucpBackColor.Color = Color.Yellow
+                form.ucpToolTipBorderColor.Color = Color.Red
+                form.cboImage.Value = ToolTipImage.Error
+                form.txtTitle.Text = "Title"
+                form.txtText.Text = "Words"
+                Raise(form.lblToolTip, "OnMouseHover", EventArgs.Empty)
+                Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
+                Dim size = DirectCast(GetType(UltraToolTipManager).GetMethod("MeasureShown", flags).Invoke(manager, Nothing), Size)
+                Using picture As New Bitmap(size.Width, size.Height), g = Graphics.FromImage(picture)
+                    Dim args As New DrawToolTipEventArgs(g, form, form.lblToolTip, New Rectangle(Point.Empty, size), "Words", Color.Empty, Color.Empty, form.Font)
+                    GetType(UltraToolTipManager).GetMethod("OnDraw", flags).Invoke(manager, New Object() {Nothing, args})
+                    Assert.Equal(Color.Red.ToArgb(), picture.GetPixel(0, 0).ToArgb())
+                    Assert.Equal(Color.Yellow.ToArgb(), picture.GetPixel(size.Width - 3, size.Height - 3).ToArgb())
+                    ' The error image (32 pixels) at the top left, beside the title.
+                    Assert.NotEqual(Color.Yellow.ToArgb(), picture.GetPixel(6 + 16, 6 + 16).ToArgb())
+                    Assert.True(size.Height > 32 + TextRenderer.MeasureText("Words", Control.DefaultFont).Height)
+                End Using
+            End Sub)
+    End Sub
+
 End Class

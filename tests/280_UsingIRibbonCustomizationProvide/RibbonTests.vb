@@ -104,4 +104,38 @@ Public Class RibbonTests
             End Sub)
     End Sub
 
+    ''' <summary>The controls under the control, all levels.</summary>
+    Private Shared Function All(root As Control) As Control()
+        Return root.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(All(c))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub CustomizeQuickAccessToolbar_FromTheRibbonsMenu_AddsATool_ButKeepsTheStockOnes()
+        Run(Sub(form, manager)
+                Field(Of UltraButton)(form, "_btnSetCustomForm").PerformClick()
+                Application.DoEvents()
+                Dim tabs = All(form).OfType(Of ToolStrip)().First(Function(s) s.Items.Cast(Of ToolStripItem)().Any(Function(i) i.Text = manager.Ribbon.Tabs("Home").Caption))
+                tabs.ContextMenuStrip.Show(tabs, New Drawing.Point(5, 5))
+                Dim customize = tabs.ContextMenuStrip.Items.Cast(Of ToolStripItem)().Single(Function(i) i.Text = "Customize Quick Access Toolbar...")
+                Dim timer As New Timer With {.Interval = 100}
+                AddHandler timer.Tick, Sub()
+                                           Dim control = Application.OpenForms.Cast(Of Form)().SelectMany(Function(f) All(f)).OfType(Of QATCustomizationControl)().FirstOrDefault()
+                                           If control Is Nothing Then Return
+                                           timer.Stop()
+                                           Dim lists = All(control).OfType(Of ListBox)().ToArray()
+                                           Dim buttons = All(control).OfType(Of Button)().ToArray()
+                                           lists(0).SelectedItem = manager.Tools("Cut").SharedProps.Caption
+                                           buttons.First(Function(b) b.Text = "Add >>").PerformClick()
+                                           ' Save is a stock tool and the dialog allows no change of stock items: it stays.
+                                           lists(1).SelectedIndex = 0
+                                           buttons.First(Function(b) b.Text = "<< Remove").PerformClick()
+                                           Field(Of UltraButton)(control.FindForm(), "btnOK").PerformClick()
+                                       End Sub
+                timer.Start()
+                customize.PerformClick()
+                timer.Dispose()
+                Assert.Equal(New String() {"Save", "Open", "Undo", "Redo", "Cut"}, manager.Ribbon.QuickAccessToolbar.Tools.Select(Function(t) t.Key).ToArray())
+            End Sub)
+    End Sub
+
 End Class

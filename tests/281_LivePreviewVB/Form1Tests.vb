@@ -94,6 +94,53 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub ColorGallery_DropsDownColorTiles_AndAClickedTileColorsTheSelection()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            form.RichTextBox1.Select(0, 6)
+            Application.DoEvents()
+            Dim colors = DirectCast(form.UltraToolbarsManager1.Tools("FontColor"), PopupGalleryTool)
+            Dim button = DirectCast(ShownItem(form, colors.SharedProps.Caption), ToolStripDropDownItem)
+            button.ShowDropDown()
+            Dim tiles = DirectCast(button.DropDownItems(0), ToolStripControlHost).Control.Controls.Cast(Of Label)().ToArray()
+            Assert.Equal(colors.Items.Count, tiles.Length)
+            Dim red = tiles(colors.Items.ToList().FindIndex(Function(i) i.Key = "Red"))
+            Assert.Equal(Color.Red, red.BackColor)
+            GetType(Control).GetMethod("OnClick", Instance).Invoke(red, {EventArgs.Empty})
+            Assert.False(button.DropDown.Visible)
+            Assert.Equal(Color.Red, form.RichTextBox1.SelectionColor)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub KeyTips_AltThenTheTabsAndTheToolsKeys_DropTheColorGalleryDown()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim ribbon = DirectCast(AllControls(form).Single(Function(c) c.GetType().Name = "RibbonView"), IMessageFilter)
+            Dim target = form.RichTextBox1.Handle
+            ' Alt pressed and let go alone, then H (the Home tab's key tip) and C (the font color gallery's).
+            For Each keyMessage In {Message.Create(target, &H104, New IntPtr(Keys.Menu), IntPtr.Zero), Message.Create(target, &H105, New IntPtr(Keys.Menu), IntPtr.Zero),
+                                 Message.Create(target, &H100, New IntPtr(Keys.H), IntPtr.Zero), Message.Create(target, &H100, New IntPtr(Keys.C), IntPtr.Zero)}
+                ribbon.PreFilterMessage(keyMessage)
+            Next
+            Dim button = DirectCast(ShownItem(form, form.UltraToolbarsManager1.Tools("FontColor").SharedProps.Caption), ToolStripDropDownItem)
+            Assert.True(button.DropDown.Visible)
+            button.DropDown.Close()
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    Private Shared Function AllControls(root As Control) As Control()
+        Return root.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c))).ToArray()
+    End Function
+
+    <Fact>
     Public Sub ExitTool_ClosesTheForm()
         Dim form As New Form1()
         form.Show()

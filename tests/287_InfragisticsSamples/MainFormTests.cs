@@ -173,6 +173,27 @@ public class MainFormTests
 		});
 	}
 
+	[Fact]
+	public void TabbedMdiOff_GivesTheDocumentsTheirBordersBack_AndOnShowsThemAsTabsAgain()
+	{
+		Run((form, manager) =>
+		{
+			Click(form, manager, "New RTF Document");
+			Click(form, manager, "New Whiteboard");
+			Func<bool> tabbed = () => form.Controls.Cast<Control>().Any(c => c.GetType().Name == "MdiTabGroupStrip" && c.Visible)
+				&& form.MdiChildren.All(f => f.FormBorderStyle == FormBorderStyle.None);
+			Assert.True(tabbed());
+			StateButtonTool button = (StateButtonTool)manager.Tools["TabbedMdi"];
+			button.Checked = false;
+			Click(form, manager, "TabbedMdi");
+			Assert.False(tabbed());
+			Assert.True(form.MdiChildren.All(f => f.FormBorderStyle == FormBorderStyle.Sizable));
+			button.Checked = true;
+			Click(form, manager, "TabbedMdi");
+			Assert.True(tabbed());
+		});
+	}
+
 	[Theory]
 	[InlineData("Office2010ToolBar")]
 	[InlineData("Office2007TabbedMdi")]

@@ -64,6 +64,48 @@ public class FrmFiltersTests
 		});
 	}
 
+	// The colours of the control's pixels as it paints itself, row by row.
+	private static int[] Drawn(Control control, int rows)
+	{
+		using (Bitmap bitmap = new Bitmap(control.Width, control.Height))
+		{
+			control.DrawToBitmap(bitmap, new Rectangle(Point.Empty, control.Size));
+			return Enumerable.Range(0, Math.Min(rows, bitmap.Height) * bitmap.Width).Select(i => bitmap.GetPixel(i % bitmap.Width, i / bitmap.Width).ToArgb()).ToArray();
+		}
+	}
+
+	[Fact]
+	public void BasicDrawFilter_ChangesTheDrawnHeading()
+	{
+		Run(form =>
+		{
+			UltraDayView view = Field<UltraDayView>(form, "dayViewBasicDrawFilter");
+			int[] filtered = Drawn(view, 20);
+			Field<CheckBox>(form, "chkBasicDrawFilterUseFilter").Checked = false;
+			Assert.NotEqual(filtered, Drawn(view, 20));
+			Field<CheckBox>(form, "chkBasicDrawFilterUseFilter").Checked = true;
+			Assert.Equal(filtered, Drawn(view, 20));
+		});
+	}
+
+	[Fact]
+	public void DayAndTimeSlotFilter_ColoursTheSlotsAndTheDays()
+	{
+		Run(form =>
+		{
+			UltraTabControl samples = Field<UltraTabControl>(form, "tabControlDrawFilters"), views = Field<UltraTabControl>(form, "tabControlDayAndTimeSlot");
+			samples.SelectedTab = samples.Tabs["dayAndTimeSlot"];
+			Application.DoEvents();
+			Assert.Contains(Color.AntiqueWhite.ToArgb(), Drawn(Field<UltraDayView>(form, "dayVwDayAndTimeSlot"), 1000));
+			views.SelectedTab = views.Tabs["Week"];
+			Application.DoEvents();
+			Assert.Contains(Color.LightGoldenrodYellow.ToArgb(), Drawn(Field<UltraWeekView>(form, "weekVwDayAndTimeSlot"), 1000));
+			Assert.Contains(Color.LightGoldenrodYellow.ToArgb(), Drawn(Field<UltraMonthViewMulti>(form, "monthVwMultiDayAndTimeSlot"), 1000));
+			Field<CheckBox>(form, "chkDayAndTimeSlotUseFilter").Checked = false;
+			Assert.DoesNotContain(Color.AntiqueWhite.ToArgb(), Drawn(Field<UltraDayView>(form, "dayVwDayAndTimeSlot"), 1000));
+		});
+	}
+
 	[Fact]
 	public void DayAndTimeSlotCheckBox_SharesOneFilterAmongTheFourViews()
 	{
@@ -104,6 +146,8 @@ public class FrmFiltersTests
 		{
 			foreach (Form cue in Application.OpenForms.OfType<VisualCueForm>().ToList())
 				cue.Close();
+			// The creation filter reads its images four folders above the running exe (here the test runner's), where there are none.
+			Field<CheckBox>(form, "chkMultipleImagesInApptUseFilter").Checked = false;
 			UltraTabControl main = Field<UltraTabControl>(form, "tabControlMain");
 			main.SelectedTab = main.Tabs[1];
 			Application.DoEvents();

@@ -48,7 +48,7 @@ namespace MemDataTable_CS.Tests
         private static void PressSummaryButtonOfLastColumn(UltraGrid grid)
         {
             MethodInfo onMouseDown = typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic);
-            onMouseDown.Invoke(grid, new object[] { new MouseEventArgs(MouseButtons.Left, 1, grid.ClientSize.Width - 4, 4, 0) });
+            onMouseDown.Invoke(grid, new object[] { new MouseEventArgs(MouseButtons.Left, 1, grid.ClientSize.Width - 12, 4, 0) });
         }
 
         [Fact]

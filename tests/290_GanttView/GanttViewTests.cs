@@ -175,4 +175,56 @@ public class GanttViewTests
 			Assert.Equal(120, gantt.TimelineSettings.ColumnWidth);
 		});
 	}
+	// The bar of the task on its shown row, as the view lays it out.
+	private static Rectangle Bar(UltraGanttView gantt, Task task, int row)
+	{
+		return (Rectangle)typeof(UltraGanttView).GetMethod("BarOf", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(gantt, new object[] { task, row });
+	}
+
+	private static void Mouse(UltraGanttView gantt, string handler, int x, int y)
+	{
+		typeof(System.Windows.Forms.Control).GetMethod(handler, BindingFlags.Instance | BindingFlags.NonPublic).Invoke(gantt, new object[] { new System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, x, y, 0) });
+	}
+
+	[Fact]
+	public void Chart_DrawsEachTasksBar_WithItsPercentComplete()
+	{
+		Run((form, gantt) =>
+		{
+			Check(form, "chkPercentComplete", true);
+			Task budget = gantt.CalendarInfo.Tasks[0].Tasks[0];
+			Rectangle bar = Bar(gantt, budget, 1);
+			using (Bitmap drawn = new Bitmap(gantt.Width, gantt.Height))
+			{
+				gantt.DrawToBitmap(drawn, new Rectangle(Point.Empty, gantt.Size));
+				int middle = bar.Top + bar.Height / 2;
+				Assert.Equal(Color.Black.ToArgb(), drawn.GetPixel(bar.Left + 2, middle).ToArgb());
+				Assert.Equal(Color.CornflowerBlue.ToArgb(), drawn.GetPixel(bar.Right - 3, middle).ToArgb());
+				Assert.Equal(Color.White.ToArgb(), drawn.GetPixel(bar.Right + 10, middle).ToArgb());
+			}
+		});
+	}
+
+	[Fact]
+	public void DraggingABar_MovesItsTaskByDays_UnlessItsStartIsLocked()
+	{
+		Run((form, gantt) =>
+		{
+			Task budget = gantt.CalendarInfo.Tasks[0].Tasks[0];
+			DateTime start = budget.StartDateTime;
+			Rectangle bar = Bar(gantt, budget, 1);
+			int days = 2 * gantt.TimelineSettings.ColumnWidth;
+			Point middle = new Point(bar.Left + bar.Width / 2, bar.Top + bar.Height / 2);
+			Mouse(gantt, "OnMouseDown", middle.X, middle.Y);
+			Mouse(gantt, "OnMouseMove", middle.X + days, middle.Y);
+			Mouse(gantt, "OnMouseUp", middle.X + days, middle.Y);
+			Assert.Equal(start.AddDays(2), budget.StartDateTime);
+
+			Check(form, "chkStartDateTime", true);
+			Mouse(gantt, "OnMouseDown", middle.X + days, middle.Y);
+			Mouse(gantt, "OnMouseMove", middle.X, middle.Y);
+			Mouse(gantt, "OnMouseUp", middle.X, middle.Y);
+			Assert.Equal(start.AddDays(2), budget.StartDateTime);
+		});
+	}
 }

@@ -233,6 +233,83 @@ namespace InfragisticsWinUltraWinListViewS.Tests
         }
 
         [Fact]
+        public void LongFolder_InDetails_ShowsAScrollBar_AndTheWheelReachesItsLastItem()
+        {
+            for (int i = 0; i < 100; i++)
+                File.WriteAllText(Path.Combine(this.folder, "f" + i.ToString("000") + ".txt"), "x");
+            this.Show(DialogResult.Yes);
+            this.SelectTestFolder();
+            this.List.Refresh();
+            Assert.True(this.List.Controls.OfType<VScrollBar>().Single().Visible);
+            UltraListViewItem last = this.List.Items[this.List.Items.Count - 1];
+            Assert.Null(last.UIElement);
+            for (int i = 0; i < 50; i++)
+                Raise(this.List, "OnMouseWheel", new MouseEventArgs(MouseButtons.None, 0, 100, 100, -120));
+            Assert.True(last.UIElement.Rect.Bottom <= this.List.ClientSize.Height);
+        }
+
+        [Fact]
+        public void HeaderClick_SortsByTheColumn_AndAgainReversesIt()
+        {
+            File.WriteAllText(Path.Combine(this.folder, "b.txt"), new string('x', 3000));
+            this.Show(DialogResult.Yes);
+            this.SelectTestFolder();
+            Func<UltraListViewColumnBase, System.Drawing.Rectangle> header = column => this.List.UIElement.GetDescendant(typeof(UltraListViewColumnHeaderUIElement), column).Rect;
+            Func<string[]> shown = () => this.List.Items.Cast<UltraListViewItem>().OrderBy(i => i.UIElement.Rect.Y).Select(i => i.Text).ToArray();
+            System.Drawing.Rectangle size = header(this.List.SubItemColumns["Size"]);
+            Raise(this.List, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, size.X + 5, size.Y + 5, 0));
+            Assert.Equal(Sorting.Ascending, this.List.SubItemColumns["Size"].Sorting);
+            Assert.Equal(new[] { "Sub", "a.txt", "b.txt" }, shown());
+            Raise(this.List, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, size.X + 5, size.Y + 5, 0));
+            Assert.Equal(new[] { "Sub", "b.txt", "a.txt" }, shown());
+        }
+
+        [Fact]
+        public void ShowGroups_ShowsEachGroupWithItsItemsUnderItsHeader()
+        {
+            this.Show(DialogResult.Yes);
+            this.SelectTestFolder();
+            Raise(this.List, "OnMouseDown", new MouseEventArgs(MouseButtons.Right, 1, 200, 400, 0));
+            MenuItem arrange = this.Field<IGContextMenu>("contextMenu1").MenuItems.Cast<MenuItem>().Single(m => m.Text == "Arrange Icons By");
+            arrange.MenuItems.Cast<MenuItem>().Single(m => m.Text == "Show Groups").PerformClick();
+            arrange.MenuItems.Cast<MenuItem>().Single(m => m.Text == "Type").PerformClick();
+            foreach (UltraListViewItem item in this.List.Items)
+            {
+                UIElement group = item.UIElement.GetAncestor(typeof(UltraListViewGroupUIElement));
+                Assert.Same(item.Group, group.GetContext(typeof(UltraListViewGroup)));
+                Assert.True(item.UIElement.Rect.Top >= group.Rect.Top + 20);
+            }
+        }
+
+        [Fact]
+        public void RestingTheMouseOnAFolder_ShowsItsToolTip()
+        {
+            this.Show(DialogResult.Yes);
+            this.SelectTestFolder();
+            string shown = null;
+            this.List.ToolTipDisplaying += (s, e) => shown = e.ToolTipText;
+            System.Drawing.Rectangle row = this.List.Items[0].UIElement.Rect;
+            Raise(this.List, "OnMouseMove", new MouseEventArgs(MouseButtons.None, 0, row.X + 30, row.Y + row.Height / 2, 0));
+            DateTime until = DateTime.Now.AddSeconds(3);
+            while (shown == null && DateTime.Now < until)
+                Application.DoEvents();
+            Assert.Equal("Sub" + Environment.NewLine + "Files" + Environment.NewLine + "b.txt", shown);
+        }
+
+        [Fact]
+        public void AutoFitColumns_FillsTheWidth_AndTheColumnMenuTurnsItOff()
+        {
+            this.Show(DialogResult.Yes);
+            this.SelectTestFolder();
+            Func<int> headersWidth = () => this.List.UIElement.GetDescendant(typeof(UltraListViewColumnHeaderAreaUIElement)).ChildElements.Cast<UIElement>().Where(h => ((UltraListViewColumnHeaderUIElement)h).Column != null).Sum(h => h.Rect.Width);
+            Assert.Equal(this.List.ClientSize.Width, headersWidth());
+            this.Call("PopulateListViewContextMenu", (object)this.List.SubItemColumns["Size"]);
+            this.Field<IGContextMenu>("contextMenu1").MenuItems.Cast<MenuItem>().Single(m => m.Text == "Auto Fit Columns").PerformClick();
+            Assert.Equal(Infragistics.Win.UltraWinListView.AutoFitColumns.None, this.List.ViewSettingsDetails.AutoFitColumns);
+            Assert.NotEqual(this.List.ClientSize.Width, headersWidth());
+        }
+
+        [Fact]
         public void BackButtonAndNavigationBar_NavigateToTheirFolders()
         {
             this.Show(DialogResult.Yes);

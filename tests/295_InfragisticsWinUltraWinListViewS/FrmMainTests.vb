@@ -173,6 +173,37 @@ Public Class FrmMainTests
     End Sub
 
     <Fact>
+    Public Sub LongFolder_InDetails_ShowsAScrollBar_AndTheWheelReachesItsLastItem()
+        For i = 0 To 99
+            File.WriteAllText(Path.Combine(folder, "f" & i.ToString("000") & ".txt"), "x")
+        Next
+        ShowForm(DialogResult.Yes)
+        SelectTestFolder()
+        form.lvwFiles.Refresh()
+        Assert.True(form.lvwFiles.Controls.OfType(Of VScrollBar)().Single().Visible)
+        Dim last = form.lvwFiles.Items(form.lvwFiles.Items.Count - 1)
+        Assert.Null(last.UIElement)
+        For i = 1 To 50
+            Raise(form.lvwFiles, "OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 100, 100, -120))
+        Next
+        Assert.True(last.UIElement.Rect.Bottom <= form.lvwFiles.ClientSize.Height)
+    End Sub
+
+    <Fact>
+    Public Sub HeaderClick_SortsByTheColumn_AndAgainReversesIt()
+        File.WriteAllText(Path.Combine(folder, "b.txt"), "bb")
+        ShowForm(DialogResult.Yes)
+        SelectTestFolder()
+        Dim header = form.lvwFiles.UIElement.GetDescendant(GetType(UltraListViewColumnHeaderUIElement), form.lvwFiles.MainColumn).Rect
+        Dim shown = Function() form.lvwFiles.Items.Cast(Of UltraListViewItem)().OrderBy(Function(i) i.UIElement.Rect.Y).Select(Function(i) i.Text).ToArray()
+        Raise(form.lvwFiles, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, header.X + 5, header.Y + 5, 0))
+        Assert.Equal(Sorting.Ascending, form.lvwFiles.MainColumn.Sorting)
+        Assert.Equal({"Sub", "a.txt", "b.txt"}, shown())
+        Raise(form.lvwFiles, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, header.X + 5, header.Y + 5, 0))
+        Assert.Equal({"Sub", "b.txt", "a.txt"}, shown())
+    End Sub
+
+    <Fact>
     Public Sub BackButtonAndNavigationBar_NavigateToTheirFolders()
         ShowForm(DialogResult.Yes)
         Dim testFolder = SelectTestFolder()

@@ -198,6 +198,24 @@ namespace FeatureBrowser.Tests
             Assert.True(asked);
             Assert.Null(combo.DataSource);
         }
+
+        [Fact]
+        public void AfterATermWithoutMatches_TheNextMatchingTermDropsTheListDownAgain()
+        {
+            this.ShowWithCategories();
+            ((IFeatureBrowserView)this.form).RequestMatchingSamples += (s, e) =>
+            {
+                if (e.SearchText == "node")
+                    e.MatchingSamples = new SampleCollection(1) { this.treeSample };
+            };
+            UltraCombo combo = (UltraCombo)typeof(SampleSearchControl).GetField("searchCombo", Any).GetValue(this.Field<SampleSearchControl>("_sampleSearchControl"));
+            combo.Text = "node";
+            combo.Text = "nodeq";
+            Assert.False(combo.IsDroppedDown);
+            combo.Text = "node";
+            Assert.True(combo.IsDroppedDown);
+            Assert.Contains(this.form.Controls.OfType<ListBox>(), l => l.Visible && l.Items.Count == 1);
+        }
     }
 
     /// <summary>The data folder comes from the registry (Mono keeps its own registry, so a key is made for the test), else from the WinDataDir setting.</summary>

@@ -1,4 +1,5 @@
 using System.Drawing;
+using System.Linq;
 using System.IO;
 using System.Reflection;
 using System.Windows.Forms;
@@ -62,6 +63,66 @@ namespace LivePreview_CS.Tests
             {
                 form.Close();
             }
+        }
+
+        [Fact]
+        public void ColorGallery_DropsDownColorTiles_AndAClickedTileColorsTheSelection()
+        {
+            Form1 form = new Form1();
+            try
+            {
+                form.Show();
+                RichTextBox text = Field<RichTextBox>(form, "richTextBox1");
+                text.Select(0, 6);
+                Application.DoEvents();
+                PopupGalleryTool colors = (PopupGalleryTool)Field<UltraToolbarsManager>(form, "ultraToolbarsManager1").Tools["FontColor"];
+                ToolStripDropDownItem button = (ToolStripDropDownItem)colors.GetType().GetProperty("ShownItem", Instance).GetValue(colors);
+                button.ShowDropDown();
+                Label[] tiles = System.Linq.Enumerable.ToArray(System.Linq.Enumerable.Cast<Label>(((ToolStripControlHost)button.DropDownItems[0]).Control.Controls));
+                Assert.Equal(colors.Items.Count, tiles.Length);
+                Label blue = tiles[System.Linq.Enumerable.ToList(colors.Items).FindIndex(i => i.Key == "Blue")];
+                Assert.Equal(Color.Blue, blue.BackColor);
+                typeof(Control).GetMethod("OnClick", Instance).Invoke(blue, new object[] { System.EventArgs.Empty });
+                Assert.False(button.DropDown.Visible);
+                Assert.Equal(Color.Blue, text.SelectionColor);
+            }
+            finally
+            {
+                form.Close();
+            }
+        }
+
+        [Fact]
+        public void KeyTips_AltThenTheTabsAndTheToolsKeys_DropTheFontSizeGalleryDown()
+        {
+            Form1 form = new Form1();
+            try
+            {
+                form.Show();
+                Application.DoEvents();
+                IMessageFilter ribbon = (IMessageFilter)All(form).Single(c => c.GetType().Name == "RibbonView");
+                System.IntPtr target = Field<RichTextBox>(form, "richTextBox1").Handle;
+                // Alt pressed and let go alone, then H (the Home tab's key tip) and S (the font size gallery's).
+                foreach (Message message in new[] { Message.Create(target, 0x104, (System.IntPtr)Keys.Menu, System.IntPtr.Zero), Message.Create(target, 0x105, (System.IntPtr)Keys.Menu, System.IntPtr.Zero),
+                    Message.Create(target, 0x100, (System.IntPtr)Keys.H, System.IntPtr.Zero), Message.Create(target, 0x100, (System.IntPtr)Keys.S, System.IntPtr.Zero) })
+                {
+                    Message m = message;
+                    ribbon.PreFilterMessage(ref m);
+                }
+                PopupGalleryTool sizes = (PopupGalleryTool)Field<UltraToolbarsManager>(form, "ultraToolbarsManager1").Tools["FontSize"];
+                ToolStripDropDownItem button = (ToolStripDropDownItem)sizes.GetType().GetProperty("ShownItem", Instance).GetValue(sizes);
+                Assert.True(button.DropDown.Visible);
+                button.DropDown.Close();
+            }
+            finally
+            {
+                form.Close();
+            }
+        }
+
+        private static Control[] All(Control root)
+        {
+            return root.Controls.Cast<Control>().SelectMany(c => new[] { c }.Concat(All(c))).ToArray();
         }
 
         [Fact]

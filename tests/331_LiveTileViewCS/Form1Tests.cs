@@ -132,13 +132,21 @@ namespace LiveTileViewCS.Tests
         }
 
         [Fact]
-        public void ResolutionList_SetsTheResolutionScale()
+        public void ResolutionList_SetsTheResolutionScale_AndSizesTheTiles()
         {
             UltraComboEditor combo = this.Control<UltraComboEditor>("ultraComboTileResolution");
             combo.SelectedIndex = 3;
             Assert.Equal(ResolutionScale.Scale180Percent, this.View.ResolutionScale);
+            Assert.Equal(new Size(126, 126), this.TileRect(this.Samples.Tiles["Google Chrome"]).Size);
             combo.SelectedIndex = 0;
             Assert.Equal(ResolutionScale.Scale80Percent, this.View.ResolutionScale);
+            Assert.Equal(new Size(56, 56), this.TileRect(this.Samples.Tiles["Google Chrome"]).Size);
+        }
+
+        // Where the view shows the tile (its tile element).
+        private Rectangle TileRect(TileBase tile)
+        {
+            return this.View.UIElement.ChildElements.Cast<Infragistics.Win.UltraWinLiveTileView.UIElements.TileUIElement>().Single(e => e.Tile == tile).Rect;
         }
 
         [Fact]

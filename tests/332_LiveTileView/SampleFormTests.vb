@@ -117,13 +117,76 @@ Public Class SampleFormTests
         Assert.Equal(11, Samples.Tiles.Count)
     End Sub
 
+    ' The view as it paints itself.
+    Private Function Drawn() As Bitmap
+        Dim bitmap As New Bitmap(View.Width, View.Height)
+        View.DrawToBitmap(bitmap, New Rectangle(Point.Empty, View.Size))
+        Return bitmap
+    End Function
+
+    ' Where the view shows the tile (its tile element), or Nothing when it is not laid out.
+    Private Function TileRect(tile As TileBase) As Rectangle?
+        For Each element As UIElements.TileUIElement In View.UIElement.ChildElements
+            If element.Tile Is tile Then Return element.Rect
+        Next
+        Return Nothing
+    End Function
+
     <Fact>
-    Public Sub ResolutionList_SetsTheResolutionScale()
+    Public Sub ResolutionList_SetsTheResolutionScale_AndSizesTheTiles()
         Dim combo = Ctl(Of UltraComboEditor)("cmbSelectTileResolution")
+        Dim chrome = Samples.Tiles("Google Chrome")
+        Dim large = Samples.Tiles("Tile SamplesLarge5")
+        Assert.Equal(New Size(150, 150), TileRect(chrome).Value.Size)
         combo.SelectedIndex = 3
         Assert.Equal(ResolutionScale.Scale180Percent, View.ResolutionScale)
+        Assert.Equal(New Size(270, 270), TileRect(chrome).Value.Size)
+        Assert.Equal(New Size(558, 558), TileRect(large).Value.Size)
         combo.SelectedIndex = 0
         Assert.Equal(ResolutionScale.Scale80Percent, View.ResolutionScale)
+        Assert.Equal(New Size(120, 120), TileRect(chrome).Value.Size)
+    End Sub
+
+    <Fact>
+    Public Sub AddedGroupAndTile_ShowAtOnce_AndARemovedTileGoes()
+        Dim paints = 0
+        AddHandler View.Paint, Sub(sender, e) paints += 1
+        ClickButton("btnAddGroup")
+        ClickButton("btnAddStaticTile")
+        Application.DoEvents()
+        Assert.True(paints > 0)
+        Dim added = View.Groups(1).Tiles(0)
+        Using drawn = Me.Drawn()
+            ' The new tile is scrolled into view and painted in its colour.
+            Dim bounds = TileRect(added).Value
+            Assert.True(View.ClientRectangle.Contains(bounds))
+            Assert.Equal(Color.FromArgb(69, 69, 69).ToArgb(), drawn.GetPixel(bounds.X + bounds.Width \ 2, bounds.Bottom - 4).ToArgb())
+        End Using
+        paints = 0
+        ClickButton("btnRemoveLastTile")
+        Application.DoEvents()
+        Assert.True(paints > 0)
+        Assert.Null(TileRect(added))
+    End Sub
+
+    <Fact>
+    Public Sub WeatherTile_ShowsItsTemplateTexts()
+        ' The medium weather tile's first frame is a TileMediumText01 with a heading and three body lines; the tile
+        ' shows them (light text on its red) as lines, not just its key.
+        Dim bounds = TileRect(Samples.Tiles("Tile SamplesMedium6")).Value
+        Dim lines = 0
+        Using drawn = Me.Drawn()
+            Dim inLine = False
+            For y = bounds.Top + 2 To bounds.Bottom - 3
+                Dim light = False
+                For x = bounds.Left + 2 To bounds.Right - 3
+                    If drawn.GetPixel(x, y).GetBrightness() > 0.8F Then light = True : Exit For
+                Next
+                If light AndAlso Not inLine Then lines += 1
+                inLine = light
+            Next
+        End Using
+        Assert.True(lines >= 3, lines.ToString())
     End Sub
 
     <Fact>

@@ -109,6 +109,8 @@ namespace MyFinances.Tests
                 Assert.Equal(4, band.Columns["Balance"].Header.VisiblePosition);
                 Assert.True(band.Columns["CustomerID"].Hidden);
                 Assert.True(band.Columns["StatementPeriod"].Hidden);
+                Assert.False(band.Columns["Description"].Hidden);
+                Assert.Equal("Items", band.Columns["Description"].Header.Caption);
                 Assert.Same(Field<UltraGridRowEditTemplate>(view, "ultraGridRowEditTemplate"), band.RowEditTemplate);
                 Assert.Equal(AllowAddNew.TemplateOnTop, grid.DisplayLayout.Override.AllowAddNew);
                 Assert.Equal("Click here to add a transaction", grid.DisplayLayout.Override.TemplateAddRowPrompt);
@@ -156,6 +158,77 @@ namespace MyFinances.Tests
                 Assert.Equal(count + 1, view.Customer.Transactions.Count);
                 ((System.ComponentModel.IEditableObject)added).CancelEdit();
                 Assert.Equal(count, view.Customer.Transactions.Count);
+            });
+        }
+
+        /// <summary>Runs the action and answers the message box it shows with OK; returns the box's text.</summary>
+        static string AnswerMessageBoxOf(Action action)
+        {
+            string text = null;
+            EventHandler answer = null;
+            answer = (s, e) =>
+            {
+                Form box = Application.OpenForms.Cast<Form>().FirstOrDefault(f => f.GetType().Name == "MessageBoxForm");
+                if (box == null || !box.Visible)
+                    return;
+                Application.Idle -= answer;
+                text = (string)box.GetType().GetField("msgbox_text", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(box);
+                box.Controls.OfType<Button>().First(b => b.Text.Replace("&", "") == "OK").PerformClick();
+            };
+            Application.Idle += answer;
+            try
+            {
+                action();
+            }
+            finally
+            {
+                Application.Idle -= answer;
+            }
+            return text;
+        }
+
+        [Fact]
+        public void EditTemplate_OkWithAnAmountThatIsNoNumber_IsRefusedWithTheGridsMessage()
+        {
+            Run(view =>
+            {
+                UltraGrid grid = Field<UltraGrid>(view, "transactionsGrid");
+                UltraGridRowEditTemplate template = Field<UltraGridRowEditTemplate>(view, "ultraGridRowEditTemplate");
+                IBankTransaction newest = (IBankTransaction)grid.Rows[0].ListObject;
+                decimal amount = newest.Amount;
+                grid.Rows[0].ShowEditTemplate();
+                Field<UltraGridCellProxy>(view, "ultraGridCellProxy3").Controls[0].Text = "abc";
+
+                string message = AnswerMessageBoxOf(() => Field<UltraButton>(view, "ultraButton1").PerformClick());
+
+                Assert.Contains("abc", message);
+                Assert.True(template.Visible);
+                Assert.Equal(amount, newest.Amount);
+                Field<UltraButton>(view, "ultraButton2").PerformClick();
+            });
+        }
+
+        [Fact]
+        public void EditTemplateOfTheAddRow_OkAddsTheTransaction_UnderItsDate()
+        {
+            Run(view =>
+            {
+                UltraGrid grid = Field<UltraGrid>(view, "transactionsGrid");
+                int count = view.Customer.Transactions.Count;
+                DateTime date = ((IBankTransaction)grid.Rows[1].ListObject).Date.AddHours(1);
+                Assert.True(grid.Rows.TemplateAddRow.ShowEditTemplate());
+                Field<UltraGridCellProxy>(view, "ultraGridCellProxy1").Controls[0].Text = "Bookshop";
+                Field<UltraGridCellProxy>(view, "ultraGridCellProxy2").Controls[0].Text = date.ToString();
+                Field<UltraGridCellProxy>(view, "ultraGridCellProxy3").Controls[0].Text = "-40";
+                Field<UltraGridCellProxy>(view, "ultraGridCellProxy4").Controls[0].Text = "Books";
+                Field<UltraButton>(view, "ultraButton1").PerformClick();
+
+                Assert.Equal(count + 1, view.Customer.Transactions.Count);
+                IBankTransaction added = (IBankTransaction)grid.Rows[1].ListObject;
+                Assert.Equal("Bookshop", added.Description);
+                Assert.Equal(-40m, added.Amount);
+                Assert.Equal("Books", added.Category);
+                Assert.Equal(((IBankTransaction)grid.Rows[2].ListObject).Balance - 40m, added.Balance);
             });
         }
 

@@ -161,5 +161,25 @@ namespace Office2010StyleRibbonCS.Tests
                 Assert.Same(manager.Tools["PopupControlContainerTool"], manager.Ribbon.ApplicationMenu2010.ActiveContentTool);
             });
         }
+
+        [Fact]
+        public void ToolbarStyle_AndTheNavigationMenusAppearance_ShowOnTheRibbon()
+        {
+            Run((form, manager) =>
+            {
+                Control view = Field<Control>(form, "_Form1_Toolbars_Dock_Area_Top").Controls.Cast<Control>().Single(c => c.GetType().Name == "RibbonView");
+                Field<UltraComboEditor>(form, "cmbStyle").Value = ToolbarStyle.Office2013;
+                // (The ribbon takes changes up while the application is idle.)
+                Application.RaiseIdle(EventArgs.Empty);
+                Assert.Equal(System.Drawing.Color.White.ToArgb(), view.BackColor.ToArgb());
+                // The appearance the grid shows, changed there, shows on the application menu as it drops down.
+                Field<UltraComboEditor>(form, "cmbAppMenu2010App").SelectedIndex = 1;
+                ((AppearanceBase)Field<PropertyGrid>(form, "pgAppMenu2010App").SelectedObject).BackColor = System.Drawing.Color.Khaki;
+                Field<UltraButton>(form, "btnDisplayAppMenu2010").PerformClick();
+                ToolStripDropDownButton file = (ToolStripDropDownButton)view.Controls.OfType<ToolStrip>().SelectMany(t => t.Items.Cast<ToolStripItem>()).Single(i => i.Text == "File");
+                Assert.Equal(System.Drawing.Color.Khaki, file.DropDown.BackColor);
+                file.DropDown.Close();
+            });
+        }
     }
 }

@@ -77,6 +77,58 @@ Public Class SamplesFormTests
             End Sub)
     End Sub
 
+    ' The colours of the control's pixels in the rectangle, as it paints itself.
+    Private Shared Function Drawn(ByVal control As Control, ByVal area As Drawing.Rectangle) As Integer()
+        Using bitmap As New Drawing.Bitmap(control.Width, control.Height)
+            control.DrawToBitmap(bitmap, New Drawing.Rectangle(Drawing.Point.Empty, control.Size))
+            Return Enumerable.Range(0, area.Width * area.Height).Select(Function(i) bitmap.GetPixel(area.X + i Mod area.Width, area.Y + i \ area.Width).ToArgb()).ToArray()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub MaxVisibleItems_ShowsTheOverflowButton_UnlessItIsNever()
+        Run(Sub(form, bar)
+                Dim farEnd As New Drawing.Rectangle(bar.Width - 24, 0, 24, bar.Height)
+                Dim plain = Drawn(bar, farEnd)
+                Assert.Single(plain.Distinct())
+                Member(Of UltraNumericEditor)(form, "neMaxVisibleItems").Value = 2
+                Assert.True(Drawn(bar, farEnd).Distinct().Count() > 1)
+                Member(Of UltraComboEditor)(form, "cbeOverflowVisibility").Value = OverflowVisibility.Never
+                Assert.Equal(plain, Drawn(bar, farEnd))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TextPlacementAndOrientation_ChangeHowTheItemsAreDrawn()
+        Run(Sub(form, bar)
+                Dim whole = Function() Drawn(bar, New Drawing.Rectangle(0, 0, bar.Width, bar.Height))
+                Dim textOnly = whole()
+                Member(Of UltraComboEditor)(form, "cbeTextPlacement").Value = TextPlacement.TextToLeftOfImage
+                Dim beside = whole()
+                Assert.NotEqual(textOnly, beside)
+                Member(Of UltraComboEditor)(form, "cbeTextOrientation").Value = TextOrientation.Vertical
+                Assert.NotEqual(beside, whole())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PreferredLocation_OpensThePeekBelowItsItem()
+        Run(Sub(form, bar)
+                Member(Of UltraNumericEditor)(form, "neAutoShowDelay").Value = 1
+                Member(Of UltraComboEditor)(form, "cbePreferredLocation").Value = PeekLocation.BelowItem
+                GetType(Control).GetMethod("OnMouseMove", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, New Object() {New MouseEventArgs(MouseButtons.None, 0, 10, 10, 0)})
+                Dim peek As Form = Nothing
+                For i = 1 To 50
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(10)
+                    peek = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f IsNot form AndAlso f.Visible)
+                    If peek IsNot Nothing Then Exit For
+                Next
+                Assert.NotNull(peek)
+                Assert.Equal(bar.PointToScreen(New Drawing.Point(0, bar.Height)).Y, peek.Top)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub StyleCombo_SetsTheBarAndTheCalendarLook()
         Run(Sub(form, bar)

@@ -24,8 +24,8 @@ namespace InfragisticsWinUltraWinScheduleS342.Tests
             return owner.GetType().GetMethod(method, Instance | BindingFlags.Static).Invoke(owner, args);
         }
 
-        // Answers the next message box (Mono's message box is a form with one button per answer).
-        static void AnswerNextMessageBox(string answer)
+        // Answers the next message box (Mono's message box is a form with one button per answer), handing its text to shown.
+        static void AnswerNextMessageBox(string answer, Action<string> shown = null)
         {
             EventHandler idle = null;
             idle = (s, e) =>
@@ -37,6 +37,8 @@ namespace InfragisticsWinUltraWinScheduleS342.Tests
                 if (button == null)
                     return;
                 Application.Idle -= idle;
+                if (shown != null)
+                    shown((string)box.GetType().GetField("msgbox_text", Instance).GetValue(box));
                 button.PerformClick();
             };
             Application.Idle += idle;
@@ -188,6 +190,72 @@ namespace InfragisticsWinUltraWinScheduleS342.Tests
         }
 
         [Fact]
+        public void WorkingHours_TheQuestionsSayWhatAddingAndRemovingDo()
+        {
+            RunSettings((form, owner, original) =>
+            {
+                UltraDayView dayView = Field<UltraDayView>(form, "dayView");
+                string text = null;
+                Func<double, double, string> range = (from, to) => new TimeRange(TimeSpan.FromHours(from), TimeSpan.FromHours(to)).ToString(true);
+                DragSlots(dayView, TimeSpan.FromHours(9), TimeSpan.FromHours(10.5));
+                AnswerNextMessageBox("Yes", t => text = t);
+                Field<Button>(form, "cmdAdd").PerformClick();
+                Assert.Equal("These settings have no working hours of their own yet, so the selected time slots will become their only working hours. Do you want to continue?", text);
+                DragSlots(dayView, TimeSpan.FromHours(10), TimeSpan.FromHours(11.5));
+                AnswerNextMessageBox("No", t => text = t);
+                Field<Button>(form, "cmdAdd").PerformClick();
+                Assert.Equal(new[] { "The selected time slots overlap the existing range " + range(9, 11) + ".", "Adding them puts " + range(10, 12) + " into the working hours as a range of its own.",
+                    "Do you want to add them anyway?" }, text.Split(new[] { Environment.NewLine }, StringSplitOptions.RemoveEmptyEntries));
+                DragSlots(dayView, TimeSpan.FromHours(10), TimeSpan.FromHours(10));
+                AnswerNextMessageBox("No", t => text = t);
+                Field<Button>(form, "cmdRemove").PerformClick();
+                Assert.Equal("Working hours: do you want to remove the range " + range(9, 11) + "?", text);
+                AnswerNextMessageBox("No", t => text = t);
+                Field<Button>(form, "cmdClear").PerformClick();
+                Assert.Equal("Working hours: do you want to remove every range?", text);
+                Assert.Single(owner.DayOfWeekSettings[System.DayOfWeek.Monday].WorkingHours);
+            });
+        }
+
+        [Fact]
+        public void TimeRangeAppearances_AddedAppearanceColorsItsSlots()
+        {
+            RunSettings((form, owner, original) =>
+            {
+                UltraDayView dayView = Field<UltraDayView>(form, "dayView");
+                DragSlots(dayView, TimeSpan.FromHours(13), TimeSpan.FromHours(13.5));
+                Field<Button>(form, "cmdAdd").PerformClick();
+                using (Bitmap shown = new Bitmap(dayView.Width, dayView.Height))
+                {
+                    dayView.DrawToBitmap(shown, new Rectangle(Point.Empty, dayView.Size));
+                    int minutes = (int)dayView.TimeSlotInterval;
+                    Func<double, Color> slot = hour => shown.GetPixel(60, 20 + (int)((hour - 7) * 60 / minutes) * 18 + 9);
+                    Assert.Equal(Color.Beige.ToArgb(), slot(13).ToArgb());
+                    Assert.Equal(Color.Beige.ToArgb(), slot(13.5).ToArgb());
+                    Assert.NotEqual(Color.Beige.ToArgb(), slot(14).ToArgb());
+                }
+            }, frmOwnerTimeSlotSettings.DialogMode.TimeRangeAppearances);
+        }
+
+        [Fact]
+        public void Dates_DoubleClickOnADayWithoutSettings_AsksAndAddsThem()
+        {
+            RunSettings((form, owner, original) =>
+            {
+                Field<TabControl>(form, "tabDateMode").SelectedIndex = 1;
+                UltraMonthViewMulti dates = Field<UltraMonthViewMulti>(form, "mvmDates");
+                DateTime date = DateTime.Today;
+                Rectangle day = dates.UIElement.GetDescendant(typeof(Infragistics.Win.UltraWinSchedule.MonthViewMulti.DayUIElement), dates.CalendarInfo.GetDay(date, true)).Rect;
+                string text = null;
+                AnswerNextMessageBox("Yes", t => text = t);
+                typeof(Control).GetMethod("OnMouseDoubleClick", Instance).Invoke(dates, new object[] { new MouseEventArgs(MouseButtons.Left, 2, day.X + day.Width / 2, day.Y + day.Height / 2, 0) });
+                Assert.Equal(date.ToShortDateString() + " has no date settings. Do you want to add date settings for it?", text);
+                Assert.NotNull(owner.DateSettings[date]);
+                Assert.Equal(owner.Name + ": settings for " + date.ToShortDateString(), Field<GroupBox>(form, "grpProps").Text);
+            });
+        }
+
+        [Fact]
         public void TimeRangeAppearances_AddAnAppearanceForTheSlots_AndClearThem()
         {
             RunSettings((form, owner, original) =>
@@ -245,6 +313,20 @@ namespace InfragisticsWinUltraWinScheduleS342.Tests
                 Field<Button>(form, "cmdRemoveRecurrence").PerformClick();
                 Assert.Empty(owner.RecurringDateSettings);
                 Assert.Equal(0, list.Items.Count);
+            });
+        }
+
+        [Fact]
+        public void Recurrences_TabShowsItsListAndItsButtons()
+        {
+            RunSettings((form, owner, original) =>
+            {
+                Field<TabControl>(form, "tabDateMode").SelectedIndex = 2;
+                Application.DoEvents();
+                Control page = Field<TabPage>(form, "tabRecurring");
+                Button add = Field<Button>(form, "cmdAddRecurrence");
+                Assert.True(add.Bottom <= page.ClientSize.Height);
+                Assert.True(Field<ListBox>(form, "lstRecurrences").Bottom <= add.Top);
             });
         }
 

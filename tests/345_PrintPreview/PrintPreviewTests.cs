@@ -86,6 +86,42 @@ namespace PrintPreview.Tests
         }
 
         [Fact]
+        public void PreviewButton_ShowsThePagesOfTheRangeAtTheZoomAndPagesThroughThem()
+        {
+            Run(form =>
+            {
+                Field<UltraTextEditor>(form, "txtPageStart").Text = "2";
+                Field<UltraTextEditor>(form, "txtPageEnd").Text = "3";
+                Field<UltraComboEditor>(form, "cmboZoomFactor").SelectedIndex = 2;
+                UltraPrintPreviewDialog dialog = Field<UltraPrintPreviewDialog>(form, "ultraPrintPreviewDialog1");
+                string shown = null, all = null;
+                System.Drawing.Size pageSize = System.Drawing.Size.Empty;
+                EventHandler close = null;
+                close = (s, e) =>
+                {
+                    if (!dialog.Visible)
+                        return;
+                    Application.Idle -= close;
+                    ToolStrip bar = dialog.Controls.OfType<ToolStrip>().Single();
+                    PictureBox page = dialog.Controls.OfType<Panel>().Single().Controls.OfType<PictureBox>().Single();
+                    shown = bar.Items.OfType<ToolStripLabel>().Last().Text;
+                    pageSize = page.Size;
+                    Field<UltraTextEditor>(form, "txtPageStart").Text = "";
+                    dialog.InvalidatePreview();
+                    bar.Items.OfType<ToolStripButton>().Single(b => b.Text == "Next >").PerformClick();
+                    all = bar.Items.OfType<ToolStripLabel>().Last().Text;
+                    dialog.Close();
+                };
+                Application.Idle += close;
+                Field<UltraButton>(form, "btnPreview").PerformClick();
+                // The 72 cars fill two pages; the range keeps the second, shown at 50%.
+                Assert.Equal("Page 1 of 1", shown);
+                Assert.Equal(new System.Drawing.Size(413, 584), pageSize);
+                Assert.Equal("Page 2 of 2", all);
+            });
+        }
+
+        [Fact]
         public void Printing_WithAPageRange_PrintsSomePagesUnderABoldCentredHeader()
         {
             Run(form =>

@@ -34,6 +34,15 @@ public class Form1Tests : IDisposable
     private UltraTabControl Tabs { get { return Field<UltraTabControl>("ultraTabControl1"); } }
     private RichTextBox Editor { get { return (RichTextBox)Tabs.SelectedTab.TabPage.Controls[0]; } }
     private RadialMenuTool Tool(string key) { return Menu.CenterTool.FindToolByKey(key); }
+    private Control MenuControl { get { return (Control)typeof(UltraRadialMenu).GetProperty("RadialMenuForm", Instance).GetValue(Menu, null); } }
+
+    /// <summary>Clicks the shown menu at the angle (degrees clockwise from the right) and distance from its centre.</summary>
+    private void ClickMenu(double degrees, double radius)
+    {
+        double a = degrees * Math.PI / 180;
+        typeof(Control).GetMethod("OnMouseClick", Instance).Invoke(MenuControl, new object[] {
+            new MouseEventArgs(MouseButtons.Left, 1, (int)(100 + radius * Math.Cos(a)), (int)(100 + radius * Math.Sin(a)), 0) });
+    }
 
     [Fact]
     public void Load_ShowsTheMenuOverTheFirstPage_AndSavesItsSettings()
@@ -97,6 +106,57 @@ public class Form1Tests : IDisposable
         Menu.CenterTool.ToolSettings.CenterButtonAppearance.Image = null;
         typeof(UltraRadialMenu).GetMethod("ClickCenterButton", Instance).Invoke(Menu, null);
         Assert.IsType<Bitmap>(Menu.CenterTool.ToolSettings.CenterButtonAppearance.Image);
+    }
+
+    [Fact]
+    public void Menu_ShowsOverThePage_AndItsCentreButtonExpandsIt()
+    {
+        Assert.Same(form, MenuControl.Parent);
+        Assert.True(MenuControl.Visible);
+        Assert.True(form.ClientRectangle.Contains(MenuControl.Bounds));
+        ClickMenu(0, 0);
+        Assert.True(Menu.Expanded);
+    }
+
+    [Fact]
+    public void ColourWellPickedInTheMenu_ColoursTheSelection_AndTheCentreButtonGoesBack()
+    {
+        ClickMenu(0, 0);
+        Editor.SelectAll();
+        ClickMenu(-67.5, 90);   // the Color tool's drill-down button (wedge 0)
+        ClickMenu(-22.5, 90);   // Font Color's (wedge 1)
+        Assert.Equal("Font Color", Menu.CenterTool.Key);
+        ClickMenu(22.5, 50);    // its third colour well (wedge 2)
+        Assert.Equal(((RadialMenuColorWellTool)Menu.CenterTool.Tools[2]).Color.ToArgb(), Editor.SelectionColor.ToArgb());
+        ClickMenu(0, 0);
+        ClickMenu(0, 0);
+        Assert.NotNull(Menu.CenterTool.Tools["Color"]);
+    }
+
+    [Fact]
+    public void FontSizeGaugeClickedInTheMenu_SizesTheSelection()
+    {
+        ClickMenu(0, 0);
+        Editor.SelectAll();
+        ClickMenu(-112.5, 90);  // Font Size's drill-down button (wedge 7)
+        ClickMenu(90, 50);      // the gauge's fifth tick, at the bottom
+        Assert.Equal(16f, Editor.SelectionFont.Size);
+    }
+
+    [Fact]
+    public void FontPickedFromTheFontTypeList_ChangesTheSelectionsFont()
+    {
+        ClickMenu(0, 0);
+        Editor.SelectAll();
+        RadialMenuFontListTool fonts = (RadialMenuFontListTool)Tool("Font Type");
+        ClickMenu(-22.5, 90);   // Font Type's drill-down button (wedge 1) opens the list
+        ToolStripDropDown drop = (ToolStripDropDown)typeof(Infragistics.Win.ValueList).GetField("dropDown", Instance).GetValue(fonts.ValueList);
+        ListBox list = (ListBox)((ToolStripControlHost)drop.Items[0]).Control;
+        list.SelectedIndex = list.Items.IndexOf("DejaVu Serif");
+        typeof(Control).GetMethod("OnMouseClick", Instance).Invoke(list, new object[] { new MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0) });
+        Assert.Equal("DejaVu Serif", Editor.SelectionFont.Name);
+        Assert.Equal("DejaVu Serif", fonts.Text);
+        Assert.NotNull(Menu.CenterTool.Tools["Color"]);
     }
 
     [Fact]

@@ -35,6 +35,13 @@ public class SampleFormTests : IDisposable
     private RichTextBox Editor { get { return (RichTextBox)Tabs.SelectedTab.TabPage.Controls[0]; } }
     private RadialMenuTool Tool(string key) { return Menu.CenterTool.FindToolByKey(key); }
 
+    /// <summary>Types the key on the shown menu.</summary>
+    private void PressOnMenu(char key)
+    {
+        Control menu = (Control)typeof(UltraRadialMenu).GetProperty("RadialMenuForm", Instance).GetValue(Menu, null);
+        typeof(Control).GetMethod("OnKeyPress", Instance).Invoke(menu, new object[] { new KeyPressEventArgs(key) });
+    }
+
     [Fact]
     public void Load_ShowsTheMenuOverTheFirstPage_AndSavesItsSettings()
     {
@@ -98,6 +105,20 @@ public class SampleFormTests : IDisposable
         typeof(UltraRadialMenu).GetMethod("ClickCenterButton", Instance).Invoke(Menu, null);
         Assert.False(Menu.Expanded);
         Assert.IsType<Bitmap>(Menu.CenterTool.ToolSettings.CenterButtonAppearance.Image);
+    }
+
+    [Fact]
+    public void KeyTips_OpenTheBoldToolsAndBoldTheSelection_EscapeGoesBack()
+    {
+        Menu.Expanded = true;
+        Editor.SelectAll();
+        PressOnMenu('b');
+        Assert.Equal("Bold", Menu.CenterTool.Key);
+        PressOnMenu('b');
+        Assert.True(Editor.SelectionFont.Bold);
+        PressOnMenu((char)Keys.Escape);
+        Assert.NotNull(Menu.CenterTool.Tools["Color"]);
+        Assert.True(Tool("Bold").Checked);
     }
 
     [Fact]

@@ -31,6 +31,15 @@ public class SampleFormTests : IDisposable
     private UltraRadialMenu Menu { get { return Field<UltraRadialMenu>("ultraRadialMenu1"); } }
     private TrackBarWithLabel Bar(string name) { return Field<TrackBarWithLabel>(name); }
 
+    /// <summary>Clicks the shown menu at the angle (degrees clockwise from the right) and distance from its centre.</summary>
+    private void ClickMenu(double degrees, double radius)
+    {
+        Control menu = (Control)typeof(UltraRadialMenu).GetProperty("RadialMenuForm", Instance).GetValue(Menu, null);
+        double a = degrees * Math.PI / 180;
+        typeof(Control).GetMethod("OnMouseClick", Instance).Invoke(menu, new object[] {
+            new MouseEventArgs(MouseButtons.Left, 1, (int)(menu.Width / 2 + radius * Math.Cos(a)), (int)(menu.Height / 2 + radius * Math.Sin(a)), 0) });
+    }
+
     [Fact]
     public void Load_AddsTheColorFontSizeFontAndBulletTools_AndShowsTheMenu()
     {
@@ -65,6 +74,18 @@ public class SampleFormTests : IDisposable
         Assert.Equal(1.5f, Menu.MenuSettings.RotationAsPercentageOfWedge);
         Bar("tbRotationInDegrees").Value = 45;
         Assert.Equal(45, Menu.MenuSettings.RotationInDegrees);
+    }
+
+    [Fact]
+    public void RotationTrackBar_TurnsTheWedgesOfTheShownMenu()
+    {
+        // Just left of the top, on the outer ring: Font Size's drill-down button (wedge 7), then the Color tool's (wedge 0) turned 40 % of a wedge back.
+        ClickMenu(-100, 90);
+        Assert.Equal("FontSize", Menu.CenterTool.Key);
+        ClickMenu(0, 0);
+        Bar("tbRotationInPercentage").Value = -40;
+        ClickMenu(-100, 90);
+        Assert.Equal("Color", Menu.CenterTool.Key);
     }
 
     [Fact]

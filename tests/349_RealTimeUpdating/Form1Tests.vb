@@ -110,4 +110,18 @@ Public Class Form1Tests
         Next
     End Sub
 
+    <Fact>
+    Public Sub TheGrid_DrawsItsRowsOpaque_AndItsHeadersInTheHeaderAppearance()
+        Dim grid = form.ultraGrid1
+        Dim cell = grid.Rows(3).Cells("DriverName").GetUIElement(Nothing, Nothing).Rect
+        Dim header = grid.DisplayLayout.Bands(0).Columns("DriverName").Header.GetUIElement().Rect
+        Using shot As New Bitmap(grid.Width, grid.Height)
+            grid.DrawToBitmap(shot, New Rectangle(0, 0, grid.Width, grid.Height))
+            ' The layout's alpha level (30) leaves the text opaque: its foreground alpha is Opaque.
+            Dim darkest = Enumerable.Range(cell.Left, cell.Width).SelectMany(Function(x) Enumerable.Range(cell.Top, cell.Height).Select(Function(y) shot.GetPixel(x, y))).Min(Function(c) CInt(c.R) + c.G + c.B)
+            Assert.InRange(darkest, 0, 150)
+            Assert.Equal(grid.DisplayLayout.Override.HeaderAppearance.BackColor.ToArgb(), shot.GetPixel(header.Left + 2, header.Top + 2).ToArgb())
+        End Using
+    End Sub
+
 End Class

@@ -1,4 +1,5 @@
 using System;
+using System.Collections.Generic;
 using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
@@ -9,9 +10,9 @@ namespace RecurrenceDialog2003_CS.Tests
 {
     public class FrmMainTests
     {
-        // Presses the appointment dialog's Recurrence button; when the 2003 dialog shows, types the
-        // pattern's text and presses the named button.
-        private static void EditRecurrence(UltraCalendarInfo info, Appointment appointment, string text, string button)
+        // Presses the appointment dialog's Recurrence button; when the 2003 dialog shows, sets its
+        // controls and presses the named button.
+        private static void EditRecurrence(UltraCalendarInfo info, Appointment appointment, Action<Form> setControls, string button)
         {
             Timer timer = new Timer { Interval = 50 };
             timer.Tick += (s, e) =>
@@ -20,15 +21,26 @@ namespace RecurrenceDialog2003_CS.Tests
                 if (dialog == null)
                     return;
                 timer.Stop();
-                dialog.Controls.Find("description", true).Single().Text = text;
+                setControls(dialog);
                 ((Button)dialog.Controls.Find(button, true).Single()).PerformClick();
             };
             timer.Start();
             typeof(UltraCalendarInfo).GetMethod("DisplayAppointmentRecurrenceDialog", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(info, new object[] { appointment });
         }
 
+        private static T Find<T>(Form dialog, string name) where T : Control
+        {
+            return (T)dialog.Controls.Find(name, true).Single();
+        }
+
+        // The appointments the calendar's views show from start to end.
+        private static List<Appointment> Shown(UltraCalendarInfo info, DateTime start, DateTime end)
+        {
+            return (List<Appointment>)typeof(UltraCalendarInfo).GetMethod("GetShownAppointments", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(info, new object[] { start, end });
+        }
+
         [Fact]
-        public void SavingARecurrence_MakesAPlainAppointmentRecur_AndRemoveTakesItAway()
+        public void SavingADailyRecurrence_ShowsItsOccurrences_AndRemoveTakesThemAway()
         {
             frmMain form = new frmMain();
             try
@@ -36,11 +48,19 @@ namespace RecurrenceDialog2003_CS.Tests
                 form.Show();
                 UltraCalendarInfo info = (UltraCalendarInfo)typeof(frmMain).GetField("ultraCalendarInfo1", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(form);
                 Appointment appointment = info.Appointments.Add(DateTime.Today.AddHours(9), DateTime.Today.AddHours(10), "Standup");
-                EditRecurrence(info, appointment, "Every weekday", "Save");
-                Assert.Equal("Every weekday", appointment.Recurrence.Description);
+                EditRecurrence(info, appointment, d =>
+                {
+                    Find<RadioButton>(d, "daily").Checked = true;
+                    Find<NumericUpDown>(d, "interval").Value = 2;
+                    Find<RadioButton>(d, "endAfter").Checked = true;
+                    Find<NumericUpDown>(d, "occurrences").Value = 3;
+                }, "Save");
+                DateTime today = DateTime.Today;
+                Assert.Equal(new[] { today.AddHours(9), today.AddDays(2).AddHours(9), today.AddDays(4).AddHours(9) }, Shown(info, today, today.AddDays(10)).Select(a => a.StartDateTime));
 
-                EditRecurrence(info, appointment, "", "RemoveRecurrence");
+                EditRecurrence(info, appointment, d => { }, "RemoveRecurrence");
                 Assert.Null(appointment.Recurrence);
+                Assert.Equal(new[] { appointment }, Shown(info, today, today.AddDays(10)));
             }
             finally
             {

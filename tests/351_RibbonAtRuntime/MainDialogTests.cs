@@ -7,6 +7,7 @@ using Infragistics.Win.UltraWinEditors;
 using Infragistics.Win.UltraWinTabControl;
 using Infragistics.Win.UltraWinToolbars;
 using Ribbon_At_Runtime;
+using Ribbon_At_Runtime.Properties;
 using Xunit;
 
 public class MainDialogTests : IDisposable
@@ -114,20 +115,60 @@ public class MainDialogTests : IDisposable
     {
         Shown(RibbonArea, Manager.Ribbon.Tabs["Vertical Groups"].Caption).PerformClick();
         Assert.Equal("Vertical Groups", Field<UltraTabControl>("ultraTabControl1").SelectedTab.Key);
-        Assert.StartsWith("AfterRibbonTabSelected", Log.Last());
-        Assert.Contains(Log, l => l.StartsWith("BeforeRibbonTabSelected"));
+        // The tab is logged by its name.
+        Assert.Equal("AfterRibbonTabSelected Vertical Groups", Log.Last());
+        Assert.Contains("BeforeRibbonTabSelected Vertical Groups", Log);
     }
 
     [Fact]
     public void ToolClicks_AndGalleryEvents_AreLogged()
     {
         Shown(RibbonArea, Caption("Bold")).PerformClick();
-        Assert.StartsWith("ToolClick", Log.Last());
+        // The tool (and the gallery item) are logged by their names.
+        Assert.Equal("ToolClick Bold", Log.Last());
 
         typeof(UltraToolbarsManager).GetMethod("ClickGalleryItem", Instance).Invoke(Manager, new object[] { Gallery, Gallery.Items["Pie"] });
-        Assert.Contains(Log, l => l.StartsWith("GalleryToolItemClick Tool:"));
+        Assert.Contains("GalleryToolItemClick Tool: Chart Types Item:Pie", Log);
 
         Gallery.SelectedGroupFilterKey = "Pie";
-        Assert.Equal("GalleryToolFilterChange Tool: " + Gallery + " Filter:Pie", Log.Last());
+        Assert.Equal("GalleryToolFilterChange Tool: Chart Types Filter:Pie", Log.Last());
+    }
+
+    [Fact]
+    public void GroupsThatDontFit_Collapse_AndDropDownWithTheirEvents()
+    {
+        form.Width = 500;
+        Application.DoEvents();
+        ToolStripItem chart = Shown(RibbonArea, "Chart \u25BE");
+        Assert.True(chart.Owner.Parent.Visible);
+        chart.PerformClick();
+        Assert.Equal(new[] { "BeforeRibbonGroupDropDown Chart", "AfterRibbonGroupDropDown Chart" }, Log.Skip(Log.Length - 2).ToArray());
+    }
+
+    [Fact]
+    public void GalleryFilterPicked_ShowsOnlyItsGroups_AndAnItemClickedIsLogged()
+    {
+        ToolStripDropDownButton gallery = (ToolStripDropDownButton)Shown(RibbonArea, Caption("Chart Types"));
+        gallery.ShowDropDown();
+        Assert.Equal("AfterToolDropdown Chart Types", Log.Last());
+        ToolStripMenuItem filters = (ToolStripMenuItem)gallery.DropDownItems[0];
+        filters.DropDownItems.Cast<ToolStripItem>().Single(i => i.Text == Resources.Bar).PerformClick();
+        Application.DoEvents();
+        Assert.Contains("GalleryToolFilterChange Tool: Chart Types Filter:" + Resources.Bar, Log);
+        Label[] shown = ((ToolStripControlHost)gallery.DropDownItems[1]).Control.Controls.Cast<Label>().ToArray();
+        // The Bar group's caption, then its items.
+        Assert.Equal(new[] { Resources.Bar }.Concat(Gallery.Groups[Resources.Bar].Items.Select(k => Gallery.Items[k].Title ?? k)), shown.Select(l => l.Text));
+        typeof(Control).GetMethod("OnClick", Instance).Invoke(shown[1], new object[] { EventArgs.Empty });
+        Assert.Contains("GalleryToolItemClick Tool: Chart Types Item:" + Gallery.Groups[Resources.Bar].Items[0], Log);
+    }
+
+    [Fact]
+    public void RibbonRightClickMenu_IsTheLoggedToolbarList_AndMinimizesTheRibbon()
+    {
+        ToolStrip tabs = Shown(RibbonArea, Manager.Ribbon.Tabs["Home"].Caption).Owner;
+        tabs.ContextMenuStrip.Show(tabs, new System.Drawing.Point(5, 5));
+        Assert.Equal("BeforeToolbarListDropdown ", Log.Last());
+        tabs.ContextMenuStrip.Items.Cast<ToolStripItem>().Single(i => i.Text == "Minimize the Ribbon").PerformClick();
+        Assert.True(Manager.Ribbon.IsMinimized);
     }
 }

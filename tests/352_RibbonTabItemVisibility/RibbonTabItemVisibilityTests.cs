@@ -78,4 +78,28 @@ public class RibbonTabItemVisibilityTests : IDisposable
         Application.DoEvents();
         Assert.Contains(ShownItems(RibbonControl), i => i.Text == "Home");
     }
+
+    private static Control[] All(Control root)
+    {
+        return root.Controls.Cast<Control>().SelectMany(c => new[] { c }.Concat(All(c))).ToArray();
+    }
+
+    [Fact]
+    public void AutoHide_DropsTheTabsDown_AndATabPickedThereShowsItsGroups()
+    {
+        Field<UltraComboEditor>(form, "cmboTabItemVisibility").SelectedIndex = (int)TabItemAreaDisplayStyle.AutoHide;
+        Application.DoEvents();
+        ShownItems(RibbonControl).Single(i => i.Text == "\u2026").PerformClick();
+        Control view = All(RibbonControl).Single(c => c.GetType().Name == "RibbonView");
+        ToolStripDropDown dropDown = (ToolStripDropDown)view.GetType().GetField("autoHideDropDown", Instance).GetValue(view);
+        Control tabs = ((ToolStripControlHost)dropDown.Items[0]).Control;
+        ShownItems(tabs).Single(i => i.Text == "Office").PerformClick();
+        Application.DoEvents();
+        Assert.Same(Manager.Ribbon.Tabs["Office"], Manager.Ribbon.SelectedTab);
+        Assert.True(dropDown.Visible);
+        // The drop-down shows the Office tab's groups, and a tool clicked there closes it.
+        ToolStripItem save = ShownItems(tabs).First(i => i.Text == "Save");
+        save.PerformClick();
+        Assert.False(dropDown.Visible);
+    }
 }

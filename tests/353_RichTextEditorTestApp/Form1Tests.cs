@@ -63,6 +63,43 @@ public class Form1Tests : IDisposable
     }
 
     [Fact]
+    public void EditingACell_ShowsTheEditorsBoxOverIt_AndItsRichTextIsWrittenBackAndDrawn()
+    {
+        UltraGrid grid = Grid;
+        UltraGridCell cell = grid.ActiveCell;
+        // The column and the rows are sized from the docked grid: 85 % of its width, half its height.
+        Assert.Equal((int)(grid.Width * .85), cell.Column.Width);
+        Assert.Equal((int)(grid.Height * .5), grid.DisplayLayout.Override.DefaultRowHeight);
+        RichTextBox box = grid.Controls.OfType<RichTextBox>().Single();
+        Assert.Same(((RichTextEditor)cell.Column.Editor).RichTextBox, box);
+        Assert.True(box.Height >= grid.DisplayLayout.Override.DefaultRowHeight - 4);
+        box.Text = "Typed in the cell";
+        box.Select(0, 5);
+        box.SelectionColor = System.Drawing.Color.Red;
+        grid.PerformAction(UltraGridAction.ExitEditMode);
+        Assert.False(cell.IsInEditMode);
+        Assert.Empty(grid.Controls.OfType<RichTextBox>());
+        string rtf = (string)cell.Value;
+        Assert.StartsWith(@"{\rtf", rtf);
+        Assert.Contains(" in the cell", rtf);
+        Assert.Contains(@"\red255\green0\blue0", rtf);
+        // The editor's element draws the cell's rich text: red pixels in the cell.
+        System.Drawing.Rectangle bounds = cell.GetUIElement(null, null).Rect;
+        using (System.Drawing.Bitmap bitmap = new System.Drawing.Bitmap(grid.Width, grid.Height))
+        {
+            grid.DrawToBitmap(bitmap, new System.Drawing.Rectangle(0, 0, grid.Width, grid.Height));
+            bool red = false;
+            for (int x = bounds.Left; x < bounds.Right && !red; x++)
+                for (int y = bounds.Top; y < Math.Min(bounds.Bottom, bitmap.Height) && !red; y++)
+                {
+                    System.Drawing.Color c = bitmap.GetPixel(x, y);
+                    red = c.R > 200 && c.G < 80 && c.B < 80;
+                }
+            Assert.True(red);
+        }
+    }
+
+    [Fact]
     public void LoadFile_PutsTheFilesRichTextInTheEditor()
     {
         string path = Path.Combine(Path.GetTempPath(), "RichTextEditorTest" + Guid.NewGuid().ToString("N") + ".rtf");

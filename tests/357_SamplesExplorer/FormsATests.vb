@@ -89,6 +89,31 @@ Public Class FormsATests
         End Try
     End Sub
 
+    ' frmAlphaBlend: at 255 the sliders draw the rows and cells opaque; turned down, they let the background picture show through.
+    <Fact>
+    Public Sub AlphaBlend_SlidersLetTheBackgroundShowThrough()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmAlphaBlend = OpenSample(Of frmAlphaBlend)(explorer, "AlphaBlend")
+            Dim grid As UltraGrid = form.UltraGrid1
+            Dim backAt As Func(Of Integer, Integer) =
+                Function(level)
+                    form.tbrAlphaLevel.Value = level
+                    form.tbrCellAlphaLevel.Value = level
+                    Invoke(form, "tbrCellAlphaLevel_Scroll", form.tbrCellAlphaLevel, EventArgs.Empty)
+                    Dim r As Rectangle = grid.DisplayLayout.UIElement.GetDescendant(GetType(CellUIElement), grid.Rows(2).Cells("Name")).Rect
+                    Using picture As New Bitmap(grid.Width, grid.Height)
+                        grid.DrawToBitmap(picture, New Rectangle(0, 0, grid.Width, grid.Height))
+                        Return picture.GetPixel(r.Right - 3, r.Top + 3).ToArgb()
+                    End Using
+                End Function
+            Assert.Equal(SystemColors.Window.ToArgb(), backAt(255))
+            Assert.NotEqual(SystemColors.Window.ToArgb(), backAt(1))
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
     ' frmColumnSizing: alpha blending puts the background picture on the grid and back off.
     <Fact>
     Public Sub ColumnSizing_AlphaBlendingSetsAndClearsTheBackground()
@@ -234,6 +259,67 @@ Public Class FormsATests
             ' The group's two conditions make one rule.
             Assert.Equal(1, DirectCast(band.Columns("ConditionGroup").ValueBasedAppearance, Infragistics.Win.ConditionValueAppearance).Count)
             Assert.Null(band.Columns("UserDefinedCondition").ValueBasedAppearance)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Whether the grid draws a pixel near the colour in the cell of the row and column.</summary>
+    Private Shared Function DrawnIn(ByVal grid As UltraGrid, ByVal row As Integer, ByVal key As String, ByVal colour As Color) As Boolean
+        Dim r As Rectangle = grid.DisplayLayout.UIElement.GetDescendant(GetType(CellUIElement), grid.Rows(row).Cells(key)).Rect
+        Using picture As New Bitmap(grid.Width, grid.Height)
+            grid.DrawToBitmap(picture, New Rectangle(0, 0, grid.Width, grid.Height))
+            For x As Integer = r.Left + 1 To r.Right - 2
+                For y As Integer = r.Top + 1 To r.Bottom - 2
+                    Dim p As Color = picture.GetPixel(x, y)
+                    If Math.Abs(CInt(p.R) - colour.R) + Math.Abs(CInt(p.G) - colour.G) + Math.Abs(CInt(p.B) - colour.B) < 90 Then Return True
+                Next
+            Next
+        End Using
+        Return False
+    End Function
+
+    ' frmConditionalFormatting: each cell is drawn in the appearance of the condition its value meets.
+    <Fact>
+    Public Sub ConditionalFormatting_CellsAreDrawnInTheirConditionsColours()
+        Dim explorer As frmMain = NewExplorer()
+        ' The sample shows as a tab as wide as the explorer's MDI area: wide enough for its last (user) column.
+        explorer.Width = 1250
+        Try
+            Dim form As frmConditionalFormatting = OpenSample(Of frmConditionalFormatting)(explorer, "ConditionalFormatting")
+            Dim grid As UltraGrid = form.UltraGrid1
+            ' Rows hold -10 to 9: row 3 is -7, row 10 is 0, row 12 is 2.
+            Assert.True(DrawnIn(grid, 3, "OperatorCondition", Color.Red))
+            Assert.True(DrawnIn(grid, 12, "OperatorCondition", Color.Blue))
+            Assert.True(DrawnIn(grid, 3, "FormulaCondition", Color.Red))
+            Assert.True(DrawnIn(grid, 10, "FormulaCondition", Color.Blue))
+            Assert.True(DrawnIn(grid, 10, "ConditionGroup", Color.Green))
+            Assert.False(DrawnIn(grid, 3, "ConditionGroup", Color.Green))
+            Assert.True(DrawnIn(grid, 12, "ComplementCondition", Color.Blue))
+            Assert.True(DrawnIn(grid, 3, "TrueCondition", Color.Red))
+            Assert.False(DrawnIn(grid, 3, "UserDefinedCondition", Color.Red))
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmConditionalFormatting: a rule added in the designer (greater than 5, red) colours the user column's cells above 5.
+    <Fact>
+    Public Sub ConditionalFormatting_DesignerRuleColoursTheUserColumn()
+        Dim explorer As frmMain = NewExplorer()
+        ' The sample shows as a tab as wide as the explorer's MDI area: wide enough for its last (user) column.
+        explorer.Width = 1250
+        Try
+            Dim form As frmConditionalFormatting = OpenSample(Of frmConditionalFormatting)(explorer, "ConditionalFormatting")
+            WithDialog(Sub() form.btnShowConditionalFormatDesigner.PerformClick(),
+                       Sub(d)
+                           d.Controls.OfType(Of ComboBox)().Single().SelectedItem = "GreaterThan"
+                           d.Controls.OfType(Of TextBox)().Single().Text = "5"
+                           d.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Add").PerformClick()
+                           d.DialogResult = DialogResult.OK
+                       End Sub)
+            Assert.True(DrawnIn(form.UltraGrid1, 17, "UserDefinedCondition", Color.Red))
+            Assert.False(DrawnIn(form.UltraGrid1, 15, "UserDefinedCondition", Color.Red))
         Finally
             explorer.Dispose()
         End Try
@@ -624,6 +710,37 @@ Public Class FormsATests
             Assert.True(grid.DisplayLayout.Bands(0).CardView)
             Assert.False(form.ultraButtonCollapseAll.Enabled)
             Assert.False(form.ultraButtonExpandAll.Enabled)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmAddRow: the add-new box's buttons add a customer, and an invoice under the active customer.
+    <Fact>
+    Public Sub AddRow_AddNewBoxButtonsAddRowsToTheirBands()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmAddRow = OpenSample(Of frmAddRow)(explorer, "AddRow")
+            Dim grid As UltraGrid = form.UltraGrid1
+            form.ultraCheckEditorAddNewBox.Checked = True
+            ' The box is the grid's top lines; its buttons, one for each band, as the grid lays them out.
+            Dim buttons As List(Of KeyValuePair(Of UltraGridBand, Rectangle)) = CType(GetType(UltraGrid).GetMethod("AddNewBoxButtons", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {0}), List(Of KeyValuePair(Of UltraGridBand, Rectangle)))
+            Assert.Equal(3, buttons.Count)
+            Dim press As Action(Of Integer) =
+                Sub(band)
+                    Dim r As Rectangle = buttons(band).Value
+                    GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)})
+                End Sub
+            press(0)
+            Assert.Equal(9, grid.Rows.Count)
+            Assert.Same(grid.Rows(8), grid.ActiveRow)
+            grid.ActiveRow = grid.Rows(1)
+            Dim invoices As Integer = grid.Rows(1).ChildBands(0).Rows.Count
+            press(1)
+            Assert.Equal(invoices + 1, grid.Rows(1).ChildBands(0).Rows.Count)
+            Assert.True(grid.Rows(1).Expanded)
+            Assert.Equal("CustomerInvoices", grid.ActiveRow.Band.Key)
+            Assert.Equal(2, CInt(grid.ActiveRow.Cells("CustomerID").Value))
         Finally
             explorer.Dispose()
         End Try

@@ -1056,7 +1056,7 @@ Public Class FormsBTests
         Return CType(menu.Items.OfType(Of ToolStripControlHost)().Single().Control, CheckedListBox)
     End Function
 
-    ' The stock menu's own "Low" item filters the products low in stock.
+    ' The stock menu's own "Low" item filters the products low in stock (in ProductName order, the form's sort column).
     <Fact>
     Public Sub CustomFilterMenus_TheStockHeadersLowItemShowsTheLowStockProducts()
         Dim f As New frmExcelStyleFiltering()
@@ -1065,7 +1065,7 @@ Public Class FormsBTests
             Dim g As UltraGrid = Grid(f, "ultraGrid")
             Dim menu As ContextMenuStrip = PressFilterButton(g, "UnitsInStock", "filterProviderMenu")
             menu.Items(3).PerformClick()
-            Assert.Equal(New String() {"Chang", "Aniseed Syrup", "Queso Cabrales", "Sir Rodney's Scones"}, Texts(g, "ProductName").ToArray())
+            Assert.Equal(New String() {"Aniseed Syrup", "Chang", "Queso Cabrales", "Sir Rodney's Scones"}, Texts(g, "ProductName").ToArray())
         Finally
             f.Dispose()
         End Try
@@ -1088,6 +1088,59 @@ Public Class FormsBTests
             Assert.Equal(New String() {"(Select All)", "Cookies", "Milk", "Produce"}, CheckList(PressFilterButton(g, "Product", "filterProviderMenu")).Items.Cast(Of String)().ToArray())
             CType(Ctl(f, "cboFunctionality"), Infragistics.Win.UltraWinEditors.UltraComboEditor).SelectedIndex = 1
             Assert.Equal(8, CheckList(PressFilterButton(g, "Product", "filterProviderMenu")).Items.Count)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' The last column (Total) shows its filter button left of the vertical scroll bar; checking one total leaves its rows.
+    <Fact>
+    Public Sub ExcelFiltering_LastColumnsFilterButtonFiltersTheTotals()
+        Dim f As New frmExcelFiltering()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f, "gridData")
+            g.Refresh()
+            Dim scrollBar As VScrollBar = g.Controls.OfType(Of VScrollBar)().Single(Function(s) s.Visible)
+            Assert.True(g.DisplayLayout.Bands(0).Columns("Total").Header.GetUIElement().Rect.Right <= scrollBar.Left)
+            Dim menu As ContextMenuStrip = PressFilterButton(g, "Total", "filterProviderMenu")
+            Dim list As CheckedListBox = CheckList(menu)
+            For i As Integer = 1 To list.Items.Count - 1
+                list.SetItemChecked(i, CStr(list.Items(i)) = "48")
+            Next
+            menu.Items.Cast(Of ToolStripItem)().Last().PerformClick()
+            Assert.Equal(New String() {"48"}, Texts(g, "Total").ToArray())
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' "Greater than 105" picked from the ID column's filter drop-down: the data source gives the rows above 105, and a click in
+    ' the grid then asks the data source only for the cells it needs (the filter is not evaluated again on every row).
+    <Fact>
+    Public Sub ExternalFiltering_GreaterThan105LeavesClicksQuick()
+        ' The form numbers its records from a shared counter: this instance starts at 0.
+        GetType(frmExternalFiltering).GetNestedType("Record", BindingFlags.NonPublic).GetField("ID_COUNTER", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).SetValue(Nothing, 0)
+        Dim f As New frmExternalFiltering()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f)
+            Dim uds As Infragistics.Win.UltraWinDataSource.UltraDataSource = CType(Ctl(f, "UltraDataSource1"), Infragistics.Win.UltraWinDataSource.UltraDataSource)
+            Dim menu As ContextMenuStrip = PressFilterButton(g, "ID", "filterDropDown")
+            Dim list As ListBox = CType(menu.Items.OfType(Of ToolStripControlHost)().Single().Control, ListBox)
+            list.SelectedIndex = list.Items.Count - 1
+            Assert.Equal(Global.My.Resources.Resources.frmExternalFiltering_GreaterThan105, list.Text)
+            GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(list, New Object() {EventArgs.Empty})
+            Assert.Equal(50001 - 106, uds.Rows.Count)
+            g.Refresh()
+            Dim requests As Integer = 0
+            AddHandler uds.CellDataRequested, Sub(s, e) requests += 1
+            For Each rowIndex As Integer In New Integer() {2, 5}
+                Dim r As Rectangle = g.DisplayLayout.UIElement.GetDescendant(GetType(CellUIElement), g.Rows(rowIndex).Cells("Text")).Rect
+                GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + 5, 0)})
+                Assert.Equal(106 + rowIndex, CInt(g.ActiveRow.Cells("ID").Value))
+            Next
+            Assert.InRange(requests, 0, 1000)
         Finally
             f.Dispose()
         End Try

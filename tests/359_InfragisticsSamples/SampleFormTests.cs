@@ -80,5 +80,32 @@ namespace Infragistics.Samples.Tests
                 Assert.Equal(1.5, scale.MaximumValue);
             });
         }
+
+        [Fact]
+        public void Sliders_ShowNoTickMarks_AsDesigned()
+        {
+            Run((form, series, scale) =>
+            {
+                UltraTrackBar slider = Find<UltraTrackBar>(form, "utbMinValue");
+                Assert.Equal(0, DarkPixelsInBottomRows(slider));
+                slider.TickmarkSettingsMajor.Visible = Infragistics.Win.DefaultableBoolean.True;
+                Assert.NotEqual(0, DarkPixelsInBottomRows(slider));
+            });
+        }
+
+        // The dark pixels in the lowest quarter of the slider, where tick marks would be drawn.
+        private static int DarkPixelsInBottomRows(Control slider)
+        {
+            using (System.Drawing.Bitmap face = new System.Drawing.Bitmap(slider.Width, slider.Height))
+            {
+                slider.DrawToBitmap(face, slider.ClientRectangle);
+                int dark = 0;
+                for (int y = face.Height * 3 / 4; y < face.Height; y++)
+                    for (int x = 0; x < face.Width; x++)
+                        if (face.GetPixel(x, y).GetBrightness() < 0.3f)
+                            dark++;
+                return dark;
+            }
+        }
     }
 }

@@ -180,6 +180,33 @@ namespace Infragistics.Win.Samples.Tests
         }
 
         [Fact]
+        public void AlertWindow_ShowsTheQuoteWithBothButtons_AndItsHistoryButtonOpensTheHistory()
+        {
+            using (FakeQuoteProxy proxy = new FakeQuoteProxy())
+            {
+                frmMain form = Started();
+                try
+                {
+                    StockWatcher watcher = Watcher(form);
+                    UltraDesktopAlertWindowInfo info = OpenWindows(AlertOf(watcher)).Single();
+                    Form window = (Form)info.DesktopAlertWindow;
+                    Assert.True(window.Visible);
+                    Assert.Contains(window.Controls.OfType<Label>(), l => l.Text.Contains(Properties.Resources.High + ": $25.20"));
+                    Assert.Equal(new[] { "no_more", "data_history" }, window.Controls.OfType<Button>().Select(b => b.Text).ToArray());
+                    window.Controls.OfType<Button>().Single(b => b.Text == "data_history").PerformClick();
+                    frmDataHistory history = (frmDataHistory)Field(watcher, "dataHistoryForm");
+                    Assert.True(history.Visible);
+                    Assert.True(window.Visible);
+                    history.Close();
+                }
+                finally
+                {
+                    Finish(form);
+                }
+            }
+        }
+
+        [Fact]
         public void DataHistoryButton_ShowsTheQuotesInAList_AndKeepsTheAlertOpen()
         {
             using (FakeQuoteProxy proxy = new FakeQuoteProxy())

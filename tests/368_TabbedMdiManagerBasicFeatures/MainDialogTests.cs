@@ -1,4 +1,5 @@
 using System;
+using System.Drawing;
 using System.IO;
 using System.Linq;
 using System.Reflection;
@@ -411,6 +412,66 @@ public class MainDialogTests
 			Application.DoEvents();
 			Assert.Same(form.MdiChildren[0], manager.ActiveTab.Form);
 			Assert.Equal(new[] { "TabSelecting", "TabSelected", "TabActivated" }, Log(form));
+		});
+	}
+
+	private static Control[] Shown(MainDialog form, string type)
+	{
+		return form.Controls.Cast<Control>().Where(c => c.GetType().Name == type && c.Visible).OrderBy(c => c.Left).ToArray();
+	}
+
+	private static void Mouse(Control control, string on, MouseButtons button, int x, int y)
+	{
+		typeof(Control).GetMethod(on, BindingFlags.Instance | BindingFlags.NonPublic).Invoke(control, new object[] { new MouseEventArgs(button, 1, x, y, 0) });
+	}
+
+	[Fact]
+	public void DraggingATab_OntoTheOtherGroupsStrip_MovesItThere()
+	{
+		Run((form, manager) =>
+		{
+			Click(form, "New Vertical Tab Group");
+			Field<ListView>(form, "lvwEventLog").Items.Clear();
+			Control[] strips = Shown(form, "MdiTabGroupStrip");
+			int y = strips[0].Height / 2;
+			Mouse(strips[0], "OnMouseDown", MouseButtons.Left, 10, y);
+			// The pressed tab (the first one the strip shows) is the active one.
+			MdiTab first = manager.ActiveTab;
+			Cursor.Position = strips[1].PointToScreen(new Point(strips[1].Width - 60, y));
+			Mouse(strips[0], "OnMouseMove", MouseButtons.Left, 40, y);
+			Mouse(strips[0], "OnMouseUp", MouseButtons.Left, 40, y);
+			Application.DoEvents();
+			Assert.Same(manager.TabGroups[1], first.TabGroup);
+			Assert.Equal(2, manager.TabGroups[1].Tabs.Count);
+			Assert.Equal(new[] { "TabDragging", "TabMoving", "TabMoved", "TabDropped" }, Log(form).Where(new[] { "TabDragging", "TabMoving", "TabMoved", "TabDropped" }.Contains).ToArray());
+		});
+	}
+
+	[Fact]
+	public void ScrollButton_ShowsTheTabsBeforeTheActiveOne()
+	{
+		Run((form, manager) =>
+		{
+			Control strip = Shown(form, "MdiTabGroupStrip").Single();
+			// The six tabs don't fit: the strip shows the active last one; the button left of "next" (left of the close button) scrolls back.
+			Mouse(strip, "OnMouseDown", MouseButtons.Left, strip.Width - 44, strip.Height / 2);
+			Assert.Equal(new[] { "TabGroupScrolling", "TabGroupScrolled" }, Log(form).Where(e => e.StartsWith("TabGroupScroll")).ToArray());
+		});
+	}
+
+	[Fact]
+	public void DraggingTheSplitter_ResizesTheGroupsBesideIt()
+	{
+		Run((form, manager) =>
+		{
+			Click(form, "New Vertical Tab Group");
+			Control splitter = Shown(form, "MdiTabGroupSplitter").Single();
+			int width = Shown(form, "MdiTabGroupStrip")[0].Width;
+			Mouse(splitter, "OnMouseDown", MouseButtons.Left, 1, 10);
+			Mouse(splitter, "OnMouseMove", MouseButtons.Left, -49, 10);
+			Mouse(splitter, "OnMouseUp", MouseButtons.Left, -49, 10);
+			Assert.Equal(width - 50, Shown(form, "MdiTabGroupStrip")[0].Width);
+			Assert.Equal(new[] { "SplitterDragging", "TabGroupResizing", "TabGroupResized", "SplitterDragged" }, Log(form).Where(e => e.StartsWith("Splitter") || e.StartsWith("TabGroupResiz")).ToArray());
 		});
 	}
 }

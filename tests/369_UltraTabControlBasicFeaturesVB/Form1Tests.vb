@@ -61,6 +61,9 @@ Public Class Form1Tests
                 form.coViewStyle.SelectedIndex = 1
                 Assert.Equal(UltraTabControlStyle.Flat, form.ultraTabControl1.Style)
                 Assert.Equal(TabOrientation.BottomLeft, form.ultraTabControl1.TabOrientation)
+                ' The tabs now run under the page.
+                Assert.Equal(1, form.ultraTabControl1.SelectedTab.TabPage.Top)
+                Assert.True(form.ultraTabControl1.SelectedTab.TabPage.Bottom < form.ultraTabControl1.Height - 20)
                 Assert.Equal(LastOf(Of TextOrientation)(), form.ultraTabControl1.TextOrientation)
                 Assert.Equal(NavigationStyle.AutoSelect, form.ultraTabControl1.NavigationStyle)
                 Assert.Equal(MultiRowSelectionStyle.MaintainRowOrder, form.ultraTabControl1.MultiRowSelectionStyle)
@@ -119,6 +122,39 @@ Public Class Form1Tests
             End Sub)
     End Sub
 
+    ' A left click on the tab control at the point.
+    Private Shared Sub ClickAt(tabs As UltraTabControl, x As Integer, y As Integer)
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tabs, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+    End Sub
+
+    <Fact>
+    Public Sub NextScrollButton_ScrollsTheTabRow_AndLogsTheScrollEvents()
+        Run(Sub(form)
+                form.optEvents.Checked = True
+                form.lvEventLog.Items.Clear()
+                Dim tabs = form.ultraTabControl1
+                ' The 31 tabs overflow the row, which ends in the previous and next buttons.
+                ClickAt(tabs, tabs.Width - 8, 10)
+                Assert.Equal({"TabScrolling", "TabScrolled"}, LoggedEvents(form))
+                ClickAt(tabs, 5, 10)
+                Assert.Same(tabs.Tabs(1), tabs.SelectedTab)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AllowTabClosing_PutsCloseButtonsOnTheTabs_ThatCloseThem()
+        Run(Sub(form)
+                P(Of RadioButton)(form, "optCloseButtons").Checked = True
+                P(Of CheckBox)(form, "chkAllowTabClosing").Checked = True
+                Dim tabs = form.ultraTabControl1
+                ' The first tab's close button ends it: its caption, padding and the button.
+                Dim right = TextRenderer.MeasureText(tabs.Tabs(0).Text, tabs.Font).Width + 34
+                ClickAt(tabs, right - 11, 11)
+                Assert.False(tabs.Tabs(0).Visible)
+                Assert.Same(tabs.Tabs(1), tabs.SelectedTab)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub ResizingTheTabControl_LogsTabPageResized()
         Run(Sub(form)
@@ -142,6 +178,8 @@ Public Class Form1Tests
                 Assert.Equal("CloseButtons", form.wizard.SelectedTab.Key)
                 form.optStyle.Checked = True
                 Assert.Equal("Styles", form.wizard.SelectedTab.Key)
+                ' The wizard shows no tabs: its page fills it.
+                Assert.Equal(1, form.wizard.SelectedTab.TabPage.Top)
             End Sub)
     End Sub
 

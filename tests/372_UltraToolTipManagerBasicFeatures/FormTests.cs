@@ -228,6 +228,23 @@ namespace UltraToolTipManager_Basic_Features.Tests
         }
 
         [Fact]
+        public void ClickedLabelsTooltip_ShowsTheFormattedTextWithoutItsMarkup_OrThePlainTextWhenRaw()
+        {
+            Run((form, manager) =>
+            {
+                F<UltraTextEditor>(form, "txtText").Text = "Plain words";
+                F<UltraFormattedTextEditor>(form, "fteFormattedToolTipText").Value = "<b>Bold</b> words";
+                UltraLabel label = F<UltraLabel>(form, "lblToolTip2");
+                FieldInfo shown = typeof(UltraToolTipManager).GetField("shownText", BindingFlags.Instance | BindingFlags.NonPublic);
+                Raise(label, "OnClick", EventArgs.Empty);
+                Assert.Equal("Bold words", shown.GetValue(manager));
+                F<UltraComboEditor>(form, "cboToolTipTextStyle").Value = ToolTipTextStyle.Raw;
+                Raise(label, "OnClick", EventArgs.Empty);
+                Assert.Equal("Plain words", shown.GetValue(manager));
+            });
+        }
+
+        [Fact]
         public void TheSecondLabelsTooltip_IsDisabledOnHover()
         {
             Run((form, manager) =>

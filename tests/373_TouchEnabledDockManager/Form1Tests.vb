@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Reflection
 Imports Infragistics.Win.UltraWinDock
 Imports TouchEnabledDockManager
 Imports Xunit
@@ -57,8 +58,42 @@ Public Class Form1Tests
         Assert.Equal(250, tree.DockAreaPane.Size.Width)
     End Sub
 
+    Private Shared Sub Raise(control As Control, method As String, e As EventArgs)
+        GetType(Control).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})
+    End Sub
+
+    <Fact>
+    Public Sub TabStrip_ShowsTheClickedTabsPane_BesideTheMdiArea()
+        Dim tree = form.UltraDockManager1.PaneFromControl(form.UltraTree1)
+        Dim area = DirectCast(tree.DockableWindow.Parent, WindowDockingArea)
+        Assert.Equal(DockStyle.Left, area.Dock)
+        Assert.Equal(250, area.Width)
+        Assert.True(area.Right <= form.Controls.OfType(Of MdiClient)().Single().Left)
+        Assert.True(form.UltraTree1.Visible)
+        Assert.False(form.UltraPanel1.Visible)
+        ' The third of the three tabs along the area's foot.
+        Raise(area, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, area.Width * 5 \ 6, area.Height - 5, 0))
+        Assert.True(form.UltraPanel1.Visible)
+        Assert.False(form.UltraTree1.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub CaptionMenuButton_AutoHide_PutsThePaneOnATabAtTheLeftEdge()
+        Dim tree = form.UltraDockManager1.PaneFromControl(form.UltraTree1)
+        Dim window = tree.DockableWindow
+        ' The menu button is left of the pin and close buttons.
+        Raise(window, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, window.Width - 46, 10, 0))
+        Dim menu = DirectCast(GetType(DockableWindow).GetField("paneMenu", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(window), ContextMenuStrip)
+        menu.Items.Cast(Of ToolStripItem)().Single(Function(i) i.Text = "Auto Hide").PerformClick()
+        Assert.False(tree.Pinned)
+        Assert.True(form._Form1UnpinnedTabAreaLeft.Width > 1)
+        Assert.True(form.UltraListView1.Visible)
+        Assert.False(form.UltraTree1.Visible)
+    End Sub
+
     <Fact>
     Public Sub EnableTouchButton_TogglesTheProviderAndNamesTheNextAction()
+        form.UltraDockManager1.PaneFromControl(form.UltraPanel1).Activate()
         form.btnEnableTouch.PerformClick()
         Assert.False(form.UltraTouchProvider1.Enabled)
         Assert.Equal("Enable Touch", form.btnEnableTouch.Text)

@@ -67,6 +67,23 @@ namespace TouchEnabledDockManager.Tests
         }
 
         [Fact]
+        public void TabStrip_ShowsTheClickedTabsPane_BelowTheTopPanel_BesideTheMdiArea()
+        {
+            UltraDockManager manager = this.Member<UltraDockManager>("ultraDockManager1");
+            UltraTree tree = this.Member<UltraTree>("ultraTree1");
+            UltraListView list = this.Member<UltraListView>("ultraListView1");
+            WindowDockingArea area = (WindowDockingArea)manager.PaneFromControl(tree).DockableWindow.Parent;
+            Assert.Equal(this.Member<UltraPanel>("ultraPanel1").Bottom, area.Top);
+            Assert.True(area.Right <= this.form.Controls.OfType<MdiClient>().Single().Left);
+            Assert.True(tree.Visible);
+            // The second of the two tabs along the area's foot.
+            typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic)
+                .Invoke(area, new object[] { new MouseEventArgs(MouseButtons.Left, 1, area.Width * 3 / 4, area.Height - 5, 0) });
+            Assert.True(list.Visible);
+            Assert.False(tree.Visible);
+        }
+
+        [Fact]
         public void EasyTouchButton_TogglesTheProviderAndNamesTheNextAction()
         {
             UltraButton button = this.Member<UltraButton>("btnEasyTouch");

@@ -76,6 +76,24 @@ namespace TouchEnabledEditorsAndGridElements.CS.Tests
         }
 
         [Fact]
+        public void EnableTouchButton_MakesTheEditorsTabsAndGridRowsSmaller_ThenLargerAgain()
+        {
+            UltraButton button = this.Find<UltraButton>("btnEnableTouch");
+            Control editor = this.Find<UltraCurrencyEditor>("ultraCurrencyEditor");
+            Control page = this.Find<Control>("ultraTabPageControl1");
+            Func<int> row = () => this.Grid.Rows[0].GetUIElement().Rect.Height;
+            int editorHeight = editor.Height, pageTop = page.Top, rowHeight = row();
+            button.PerformClick();
+            Assert.True(editor.Height < editorHeight);
+            Assert.True(page.Top < pageTop);
+            Assert.True(row() < rowHeight);
+            button.PerformClick();
+            Assert.Equal(editorHeight, editor.Height);
+            Assert.Equal(pageTop, page.Top);
+            Assert.Equal(rowHeight, row());
+        }
+
+        [Fact]
         public void AddButtons_AddsALeftAndRightButtonToTheEditors_ThenRemovesThem()
         {
             this.Toggle("ultraCheckEditor_AddButtonRightLeft");

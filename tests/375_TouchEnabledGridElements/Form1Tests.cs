@@ -171,6 +171,21 @@ namespace TouchEnabledGridElements.Tests
         }
 
         [Fact]
+        public void EasyTouchButton_MakesTheGridRowsAndTheOptionsSmaller_ThenLargerAgain()
+        {
+            UltraButton button = this.Find<UltraButton>("btnEasyTouch");
+            Control combo = this.Find<UltraComboEditor>("cmbEnableSummary");
+            Func<int> row = () => this.Grid.Rows[0].GetUIElement().Rect.Height;
+            int rowHeight = row(), comboHeight = combo.Height;
+            button.PerformClick();
+            Assert.True(row() < rowHeight);
+            Assert.True(combo.Height < comboHeight);
+            button.PerformClick();
+            Assert.Equal(rowHeight, row());
+            Assert.Equal(comboHeight, combo.Height);
+        }
+
+        [Fact]
         public void EasyTouchButton_TogglesTouchAndNamesTheNextAction()
         {
             UltraButton button = this.Find<UltraButton>("btnEasyTouch");

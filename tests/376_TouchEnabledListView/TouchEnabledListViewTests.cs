@@ -65,6 +65,18 @@ namespace TouchEnabledListView.Tests
         }
 
         [Fact]
+        public void EnableTouchButton_MakesTheItemsSmaller_ThenLargerAgain()
+        {
+            this.Member<UltraComboEditor>("cmbViewStyle").SelectedIndex = (int)UltraListViewStyle.List;
+            UltraButton button = this.Member<UltraButton>("btnEnableEasyTouch");
+            int touchHeight = this.List.Items[0].UIElement.Rect.Height;
+            button.PerformClick();
+            Assert.True(this.List.Items[0].UIElement.Rect.Height < touchHeight);
+            button.PerformClick();
+            Assert.Equal(touchHeight, this.List.Items[0].UIElement.Rect.Height);
+        }
+
+        [Fact]
         public void ViewStyleCombo_SetsTheViewOfTheIndex()
         {
             this.Member<UltraComboEditor>("cmbViewStyle").SelectedIndex = 1;
@@ -86,6 +98,8 @@ namespace TouchEnabledListView.Tests
         public void InTheDetailsView_AClickOnAnItemsCheckBoxChecksIt()
         {
             this.Member<UltraCheckEditor>("chkEnableCheckBoxes").Checked = true;
+            // Details is the combo's first item, selected at Load before its handler was attached: another view is picked first.
+            this.Member<UltraComboEditor>("cmbViewStyle").SelectedIndex = (int)UltraListViewStyle.List;
             this.Member<UltraComboEditor>("cmbViewStyle").SelectedIndex = (int)UltraListViewStyle.Details;
             UltraListViewItem first = this.List.Items[0];
             System.Drawing.Rectangle row = first.UIElement.Rect;

@@ -65,6 +65,25 @@ Public Class Form1Tests
         Assert.Equal("Disable Touch", form.btnEnableTouch.Text)
     End Sub
 
+    ''' <summary>Presses the left button at the first height, moves to the second and lets go (a swipe).</summary>
+    Private Shared Sub Drag(control As Control, fromY As Integer, toY As Integer)
+        For Each e In {("OnMouseDown", fromY), ("OnMouseMove", toY), ("OnMouseUp", toY)}
+            GetType(Control).GetMethod(e.Item1, Instance).Invoke(control, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 200, e.Item2, 0)})
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ASwipeOnTheDayView_ScrollsItsSlotsUnderTouch_AndSelectsThemWithoutTouch()
+        Dim day = form.UltraDayView1
+        Drag(day, 400, 100)
+        Dim top = day.FirstVisibleTimeSlot.StartTime
+        Assert.True(top.TimeOfDay > TimeSpan.FromHours(7))
+        form.btnEnableTouch.PerformClick()
+        Drag(day, 100, 200)
+        Assert.Equal(top, day.FirstVisibleTimeSlot.StartTime)
+        Assert.True(day.SelectedTimeSlotRange.EndDateTime - day.SelectedTimeSlotRange.StartDateTime > TimeSpan.FromHours(1))
+    End Sub
+
     <Fact>
     Public Sub DesktopAlertButton_ThenTheReminder_ShowsTheAlertOfTheAppointment()
         ClickOnTab(5, form.btnShowDesktopAlert)

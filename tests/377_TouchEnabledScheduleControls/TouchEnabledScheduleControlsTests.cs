@@ -95,6 +95,40 @@ namespace TouchEnabledScheduleControls.Tests
             Assert.Equal(enabled ? "Enable Touch" : "Disable Touch", button.Text);
         }
 
+        /// <summary>Presses the left button at the first point, moves to the second and lets go (a swipe).</summary>
+        private static void Drag(Control control, int x, int fromY, int toY)
+        {
+            foreach (KeyValuePair<string, int> step in new[] { new KeyValuePair<string, int>("OnMouseDown", fromY), new KeyValuePair<string, int>("OnMouseMove", toY), new KeyValuePair<string, int>("OnMouseUp", toY) })
+                typeof(Control).GetMethod(step.Key, BindingFlags.Instance | BindingFlags.NonPublic).Invoke(control, new object[] { new MouseEventArgs(MouseButtons.Left, 1, x, step.Value, 0) });
+        }
+
+        [Fact]
+        public void ASwipeOnTheDayView_ScrollsItsSlotsUnderTouch_AndSelectsThemWithoutTouch()
+        {
+            UltraDayView day = this.Member<UltraDayView>("ultraDayView1");
+            DateTime top = day.TimeSlots.First().StartTime;
+            Drag(day, 200, 400, 100);
+            Assert.NotNull(day.FirstVisibleTimeSlot);
+            Assert.True(day.FirstVisibleTimeSlot.StartTime > top.AddHours(7));
+            top = day.FirstVisibleTimeSlot.StartTime;
+            this.Member<UltraButton>("btnEnableTouch").PerformClick();
+            Drag(day, 200, 100, 200);
+            Assert.Equal(top, day.FirstVisibleTimeSlot.StartTime);
+            Assert.True(day.SelectedTimeSlotRange.EndDateTime - day.SelectedTimeSlotRange.StartDateTime > TimeSpan.FromHours(1));
+        }
+
+        [Fact]
+        public void ASwipeUpOnTheMonthView_ScrollsItsWeeksUnderTouch()
+        {
+            UltraMonthViewSingle month = this.Member<UltraMonthViewSingle>("ultraMonthViewSingle1");
+            Infragistics.Win.UltraWinTabControl.UltraTabControl tabs = this.Member<Infragistics.Win.UltraWinTabControl.UltraTabControl>("ultraTabControl1");
+            tabs.SelectedTab = tabs.Tabs[2];
+            Application.DoEvents();
+            DateTime first = month.FirstVisibleDay.Date;
+            Drag(month, 100, month.Height - 10, 20);
+            Assert.True(month.FirstVisibleDay.Date >= first.AddDays(14));
+        }
+
         [Fact]
         public void DesktopAlertButton_PreparesTheAlertOfAnAppointmentWithAReminder()
         {

@@ -57,6 +57,17 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub EnableTouchButton_MakesTheRowsLower_ThenHigherAgain()
+        Dim view = form.UltraTimelineView1
+        Dim point As New Point(200, 100)
+        Assert.Equal("Owner 1", view.OwnerFromPoint(point).Name)
+        form.btnEnableTouch.PerformClick()
+        Assert.Equal("Owner 2", view.OwnerFromPoint(point).Name)
+        form.btnEnableTouch.PerformClick()
+        Assert.Equal("Owner 1", view.OwnerFromPoint(point).Name)
+    End Sub
+
+    <Fact>
     Public Sub EnableTouchButton_TogglesTheProviderAndNamesTheNextAction()
         form.btnEnableTouch.PerformClick()
         Assert.False(form.UltraTouchProvider1.Enabled)

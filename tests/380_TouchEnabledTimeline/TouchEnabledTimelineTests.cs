@@ -57,6 +57,22 @@ namespace TouchEnabledTimeline.Tests
         }
 
         [Fact]
+        public void EnableTouchButton_MakesTheRowsAndTheScrollBarLower_ThenHigherAgain()
+        {
+            UltraTimelineView view = this.Member<UltraTimelineView>("ultraTimelineView1");
+            HScrollBar bar = view.Controls.OfType<HScrollBar>().Single();
+            System.Drawing.Point point = new System.Drawing.Point(200, 100);
+            int barHeight = bar.Height;
+            Assert.Equal("Owner 1", view.OwnerFromPoint(point).Name);
+            this.Member<UltraButton>("btnEnableTouch").PerformClick();
+            Assert.Equal("Owner 2", view.OwnerFromPoint(point).Name);
+            Assert.True(bar.Height < barHeight);
+            this.Member<UltraButton>("btnEnableTouch").PerformClick();
+            Assert.Equal("Owner 1", view.OwnerFromPoint(point).Name);
+            Assert.Equal(barHeight, bar.Height);
+        }
+
+        [Fact]
         public void EnableTouchButton_TogglesTheProviderAndNamesTheNextAction()
         {
             UltraButton button = this.Member<UltraButton>("btnEnableTouch");

@@ -38,6 +38,23 @@ Public Class FrmMainTests
     End Sub
 
     <Fact>
+    Public Sub TouchOptions_MakeTheToolbarsLower_AndHigherAgain()
+        Dim top = form.Controls.OfType(Of UltraToolbarsDockArea)().Single(Function(a) a.DockedPosition = DockedPosition.Top)
+        Dim touchHeight = top.Height
+        form.UltraOptionSet1.CheckedIndex = 1
+        Application.DoEvents()
+        Assert.True(top.Height < touchHeight)
+        form.UltraOptionSet1.CheckedIndex = 0
+        Application.DoEvents()
+        Assert.Equal(touchHeight, top.Height)
+        ' Default: the toolbars follow the form's touch provider.
+        form.UltraOptionSet1.CheckedIndex = 2
+        form.UltraOptionSet2.CheckedIndex = 1
+        Application.DoEvents()
+        Assert.True(top.Height < touchHeight)
+    End Sub
+
+    <Fact>
     Public Sub FormTouchOption_SwitchesTheTouchProvider()
         form.UltraOptionSet2.CheckedIndex = 1
         Assert.False(form.UltraTouchProvider1.Enabled)

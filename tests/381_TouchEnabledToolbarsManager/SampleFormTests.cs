@@ -65,6 +65,23 @@ namespace TouchEnabledToolbarsManager.Tests
         }
 
         [Fact]
+        public void TouchOptions_MakeTheToolbarsLower_AndHigherAgain()
+        {
+            UltraToolbarsDockArea top = this.Menu.Controls.OfType<UltraToolbarsDockArea>().Single(a => a.DockedPosition == DockedPosition.Top);
+            int touchHeight = top.Height;
+            Member<UltraOptionSet>(this.form, "optTouchOnToolbars").CheckedIndex = 1;
+            Application.DoEvents();
+            Assert.True(top.Height < touchHeight);
+            // Default: the toolbars follow the touch provider (on).
+            Member<UltraOptionSet>(this.form, "optTouchOnToolbars").CheckedIndex = 2;
+            Application.DoEvents();
+            Assert.Equal(touchHeight, top.Height);
+            Member<UltraOptionSet>(this.form, "optTouchOnForm").CheckedIndex = 1;
+            Application.DoEvents();
+            Assert.True(top.Height < touchHeight);
+        }
+
+        [Fact]
         public void TouchOnFormOption_SwitchesTheTouchProvider()
         {
             Member<UltraOptionSet>(this.form, "optTouchOnForm").CheckedIndex = 1;

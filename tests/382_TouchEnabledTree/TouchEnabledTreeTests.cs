@@ -57,6 +57,20 @@ namespace TouchEnabledTree.Tests
         }
 
         [Fact]
+        public void EnableTouchButton_MakesTheNodesLower_ThenHigherAgain()
+        {
+            UltraButton button = this.Member<UltraButton>("btnEnableTouch");
+            this.Tree.Refresh();
+            int touchTop = this.Tree.Nodes[1].Bounds.Top;
+            button.PerformClick();
+            this.Tree.Refresh();
+            Assert.True(this.Tree.Nodes[1].Bounds.Top < touchTop);
+            button.PerformClick();
+            this.Tree.Refresh();
+            Assert.Equal(touchTop, this.Tree.Nodes[1].Bounds.Top);
+        }
+
+        [Fact]
         public void NodeStyleCombo_SetsTheNodeStyleOfTheIndex()
         {
             this.Member<UltraComboEditor>("cmbNodeStyle").SelectedIndex = 2;

@@ -170,5 +170,36 @@ namespace UltraGanttViewPrintDemo_CS.Tests
                 closer.Stop();
             }
         }
+
+        /// <summary>Opens the preview by its button and returns whether its first page has ink in the rows from top to bottom.</summary>
+        private bool PreviewHasInk(int top, int bottom)
+        {
+            bool inked = false;
+            Timer closer = new Timer { Interval = 200 };
+            closer.Tick += (s, e) =>
+            {
+                UltraPrintPreviewDialog preview = Application.OpenForms.OfType<UltraPrintPreviewDialog>().FirstOrDefault();
+                if (preview == null || !preview.Visible)
+                    return;
+                closer.Stop();
+                Bitmap page = (Bitmap)preview.Controls.OfType<Panel>().Single().Controls.OfType<PictureBox>().Single().Image;
+                inked = Enumerable.Range(100, 627).Any(x => Enumerable.Range(top, bottom - top).Any(y => page.GetPixel(x, y).GetBrightness() < 0.5f));
+                preview.Close();
+            };
+            closer.Start();
+            this.Part<Control>("btnPrintPreview").GetType().GetMethod("PerformClick").Invoke(this.Part<Control>("btnPrintPreview"), null);
+            closer.Stop();
+            return inked;
+        }
+
+        [Fact]
+        public void PrintPreview_ShowsTheLegendLineOnlyWhileTheLegendIsShown()
+        {
+            // The tasks fill the page's top; the legend's texts sit on its last line above the bottom margin.
+            Assert.True(this.PreviewHasInk(100, 115));
+            Assert.True(this.PreviewHasInk(1040, 1069));
+            this.Part<UltraComboEditor>("cmbShowLegend").Value = ShowLegend.None;
+            Assert.False(this.PreviewHasInk(1040, 1069));
+        }
     }
 }

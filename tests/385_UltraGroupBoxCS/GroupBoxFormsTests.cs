@@ -201,5 +201,28 @@ namespace UltraGroupBox_CS.Tests
                 Assert.Equal(props.ExpansionIndicatorWhenExpanded, group.ExpansionIndicator);
             });
         }
+
+        [Fact]
+        public void RotatingHeader_CollapsesTowardASideHeader_AndExpandsAboveABottomHeader()
+        {
+            Run<RotatingHeaderForm>(form =>
+            {
+                UltraExpandableGroupBox group = Member<UltraExpandableGroupBox>(form, "ultraExpandableGroupBox1");
+                RotationProps props = (RotationProps)Member<PropertyGrid>(form, "propertyGrid1").SelectedObject;
+                props.HeaderPositionWhenCollapsed = GroupBoxHeaderPosition.Right;
+                props.HeaderPositionWhenExpanded = GroupBoxHeaderPosition.BottomOnBorder;
+                Size expanded = group.Size;
+
+                group.Expanded = false;
+                Application.DoEvents();
+                Assert.Equal(expanded.Height, group.Height);
+                Assert.True(group.Width < 30);
+
+                group.Expanded = true;
+                Application.DoEvents();
+                Assert.Equal(expanded, group.Size);
+                Assert.True(group.Panel.Bottom < group.Height - 16);
+            });
+        }
     }
 }

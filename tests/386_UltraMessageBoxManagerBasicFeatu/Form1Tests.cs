@@ -32,6 +32,9 @@ public class Form1Tests
     // The texts the last message box showed (its areas' texts and its buttons').
     static string[] shownTexts;
 
+    // Its labels' texts with their colours and their area's back colour.
+    static Tuple<string, Color, Color>[] shownLabels;
+
     static System.Collections.Generic.IEnumerable<Control> All(Control parent)
     {
         return parent.Controls.Cast<Control>().SelectMany(c => new[] { c }.Concat(All(c)));
@@ -50,6 +53,7 @@ public class Form1Tests
                     timer.Stop();
                     caption = f.Text;
                     shownTexts = All(f).Select(c => c.Text).Where(t => t.Length > 0).ToArray();
+                    shownLabels = All(f).OfType<Label>().Select(l => Tuple.Create(l.Text, l.ForeColor, l.Parent.BackColor)).ToArray();
                     var button = buttonText == null ? (Button)f.AcceptButton : All(f).OfType<Button>().FirstOrDefault(b => b.Text.Replace("&", "") == buttonText);
                     if (button != null)
                         button.PerformClick();
@@ -175,6 +179,23 @@ public class Form1Tests
             Assert.Contains("The footer can hold formatted text and an image.", shownTexts);
             var buttons = new[] { "Yes", "No", "Cancel", "Help" };
             Assert.Equal(buttons, shownTexts.Where(buttons.Contains));
+        }
+        finally { form.Close(); }
+    }
+
+    [Fact]
+    public void VistaStyle_ShowsTheHeaderInBlue_AndTheTextOnAWindowColouredBand()
+    {
+        var form = Open();
+        try
+        {
+            Find<ComboBox>(form, "cmbBtnStyle").SelectedItem = MessageBoxStyle.Vista;
+            PressInNextMessageBox(null, () => Find<Infragistics.Win.Misc.UltraButton>(form, "btnShowMessageBox").PerformClick());
+            var header = shownLabels.Single(l => l.Item1 == "UltraMessageBoxManager");
+            Assert.Equal(Color.FromArgb(0, 51, 153), header.Item2);
+            Assert.Equal(SystemColors.Window, header.Item3);
+            Assert.Equal(SystemColors.Window, shownLabels.Single(l => l.Item1.StartsWith("This message box")).Item3);
+            Assert.NotEqual(SystemColors.Window, shownLabels.Single(l => l.Item1.StartsWith("The footer")).Item3);
         }
         finally { form.Close(); }
     }

@@ -29,6 +29,12 @@ public class UltraTrackBarFormTests
         Invoke(trackBar, "OnMouseUp", new MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0));
     }
 
+    // The left button pressed, moved or released at a point of the track bar.
+    static void Mouse(UltraTrackBar trackBar, string method, int x, int y)
+    {
+        Invoke(trackBar, method, new MouseEventArgs(MouseButtons.Left, 1, x, y, 0));
+    }
+
     static void Invoke(object target, string method, object arg)
     {
         typeof(UltraTrackBar).GetMethod(method, BindingFlags.Instance | BindingFlags.NonPublic).Invoke(target, new[] { arg });
@@ -121,6 +127,62 @@ public class UltraTrackBarFormTests
             Assert.Equal(100, scale.Value);
             MoveWithMouse(scale, 150);
             Assert.Equal(150, scale.Value);
+        }
+    }
+
+    [Fact]
+    public void SizeButtons_GoToTheEnds_AndStepByOne()
+    {
+        using (var form = new UltraTrackBarForm())
+        {
+            form.Show();
+            var width = F<UltraTrackBar>(form, "utbRectWidth");
+            // The buttons sit on the track's line, above the tick marks: min and decrement at the
+            // left end, increment and max at the right.
+            int y = (width.Height - 6) / 2;
+            foreach (int x in new[] { 3, width.Width - 25 })
+            {
+                Mouse(width, "OnMouseDown", x, y);
+                Mouse(width, "OnMouseUp", x, y);
+            }
+            Assert.Equal("Rectangle Width = 1", F<Control>(form, "lblRectWidth").Text);
+            Mouse(width, "OnMouseDown", width.Width - 3, y);
+            Mouse(width, "OnMouseUp", width.Width - 3, y);
+            Assert.Equal("Rectangle Width = " + width.MaxValue, F<Control>(form, "lblRectWidth").Text);
+        }
+    }
+
+    [Fact]
+    public void HueThumb_DraggedToTheMiddle_GivesAMiddleHue()
+    {
+        using (var form = new UltraTrackBarForm())
+        {
+            form.Show();
+            var hue = F<UltraTrackBar>(form, "utbHue");
+            int y = (hue.Height - 6) / 2;
+            // At hue 0 the thumb is at the track's left end.
+            Mouse(hue, "OnMouseDown", 6, y);
+            Mouse(hue, "OnMouseMove", hue.Width / 2, y);
+            Mouse(hue, "OnMouseUp", hue.Width / 2, y);
+            Assert.InRange(hue.Value, 170, 190);
+            Assert.Equal("Hue = " + hue.Value, F<Control>(form, "lblHue").Text);
+        }
+    }
+
+    [Fact]
+    public void HueTrack_ShowsTheColourOfEachValue()
+    {
+        using (var form = new UltraTrackBarForm())
+        {
+            form.Show();
+            var hue = F<UltraTrackBar>(form, "utbHue");
+            using (var bitmap = new Bitmap(hue.Width, hue.Height))
+            {
+                hue.DrawToBitmap(bitmap, new Rectangle(Point.Empty, bitmap.Size));
+                // A third along the track lies about hue 120: green.
+                var c = bitmap.GetPixel(hue.Width / 3, (hue.Height - 6) / 2);
+                Assert.True(c.G > 200 && c.R < 100 && c.B < 100, c.ToString());
+            }
         }
     }
 

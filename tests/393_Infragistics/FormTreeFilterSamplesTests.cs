@@ -61,6 +61,28 @@ public class FormTreeFilterSamplesTests : IDisposable
     }
 
     [Fact]
+    public void CustomColorFilter_DrawsTheWordsInTheirColoursInPlaceOfTheText()
+    {
+        var tree = Find<UltraTree>("treeDrawBasic");
+        Find<CheckBox>("checkBoxCustomColorNodeTextDrawFilter").Checked = true;
+        int blue = 0, red = 0, dark = 0;
+        using (var bitmap = new Bitmap(tree.Width, tree.Height))
+        {
+            tree.DrawToBitmap(bitmap, new Rectangle(Point.Empty, tree.Size));
+            for (int y = 0; y < bitmap.Height; y++)
+                for (int x = 0; x < bitmap.Width; x++)
+                {
+                    Color c = bitmap.GetPixel(x, y);
+                    if (c.B > 150 && c.R < 100 && c.G < 100) blue++;
+                    else if (c.R > 150 && c.G < 100 && c.B < 100) red++;
+                    else if (c.R < 100 && c.G < 100 && c.B < 100) dark++;
+                }
+        }
+        Assert.True(blue > 20 && red > 20, blue + " blue, " + red + " red");
+        Assert.Equal(0, dark);
+    }
+
+    [Fact]
     public void CreationFilterCheckBoxes_SetTheTreesCreationFilters()
     {
         Find<CheckBox>("checkBoxNoVerticalScrollbarCreationFilter").Checked = true;
@@ -99,7 +121,7 @@ public class FormTreeFilterSamplesTests : IDisposable
         IUIElementDrawFilter colors = new CustomColorNodeTextDrawFilter(new[] { ' ' }, Color.Blue, Color.Red);
         var text = new UIElementDrawParams { Element = new NodeTextUIElement(null) };
         var other = new UIElementDrawParams { Element = new Element(null) };
-        Assert.Equal(DrawPhase.AfterDrawElement, colors.GetPhasesToFilter(ref text));
+        Assert.Equal(DrawPhase.BeforeDrawForeground, colors.GetPhasesToFilter(ref text));
         Assert.Equal(DrawPhase.None, colors.GetPhasesToFilter(ref other));
         IUIElementDrawFilter focus = new RemoveFocusRectangleDrawFilter();
         Assert.Equal(DrawPhase.BeforeDrawFocus, focus.GetPhasesToFilter(ref other));

@@ -141,6 +141,38 @@ Public Class PrintDemoTests
         End Using
     End Sub
 
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (name As IntPtr) As IntPtr
+    Private Declare Function XkbLockModifiers Lib "libX11.so.6" (display As IntPtr, device As UInteger, affect As UInteger, values As UInteger) As Integer
+    Private Declare Function XCloseDisplay Lib "libX11.so.6" (display As IntPtr) As Integer
+
+    ' Locks or unlocks Caps Lock on the X display the tests run in, as pressing the key does.
+    Private Shared Sub SetCapsLock(locked As Boolean)
+        Dim display = XOpenDisplay(IntPtr.Zero)
+        XkbLockModifiers(display, &H100UI, 2UI, If(locked, 2UI, 0UI))
+        XCloseDisplay(display)
+    End Sub
+
+    <Fact>
+    Public Sub StatusBar_ShowsCapsWhileLocked_AProgressBar_AndAZoomSlider()
+        Run(Sub(main, child)
+                Dim bar = Member(Of UltraStatusBar)(main, "sbMain")
+                SetCapsLock(True)
+                Try
+                    Assert.Equal("CAPS", bar.Panels(1).DisplayText)
+                Finally
+                    SetCapsLock(False)
+                End Try
+                Assert.Equal("", bar.Panels(1).DisplayText)
+                bar.Refresh()
+                Assert.Equal(0, bar.Controls.OfType(Of ProgressBar)().Single().Value)
+                Assert.Equal("0%", bar.Panels(3).DisplayText)
+                Dim slider = bar.Controls.OfType(Of TrackBar)().Single()
+                Assert.Equal("100%", bar.Panels(4).DisplayText)
+                slider.Value += slider.LargeChange
+                Assert.Equal("150%", bar.Panels(4).DisplayText)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub DefinePrintStyles_ListsTheStyles_AndEditRequestsTheSelectedOne()
         Using document As New UltraSchedulePrintDocument()

@@ -79,6 +79,46 @@ namespace Infragistics.Stubs.Tests
 		}
 
 		[Fact]
+		public void ASortIndicatorSortsTheRows_NoneTakesTheColumnOut()
+		{
+			UltraGrid grid = Bind();
+			UltraGridColumn name = grid.DisplayLayout.Bands[0].Columns["Name"];
+			name.SortIndicator = SortIndicator.Descending;
+			Assert.Equal("pear fig banana Apple", Names(grid));
+			name.SortIndicator = SortIndicator.None;
+			Assert.Equal(0, grid.DisplayLayout.Bands[0].SortedColumns.Count);
+			Assert.Equal("pear Apple fig banana", Names(grid));
+		}
+
+		[Fact]
+		public void AddRowCells_HoldTheColumnsDefault_ElseDBNull()
+		{
+			UltraGrid grid = Bind();
+			grid.DisplayLayout.Override.AllowAddNew = AllowAddNew.TemplateOnBottom;
+			grid.DisplayLayout.Bands[0].Columns["Group"].DefaultCellValue = 3;
+			UltraGridRow addRow = grid.Rows.TemplateAddRow;
+			Assert.Equal(DBNull.Value, addRow.Cells["Name"].Value);
+			Assert.Equal(3, addRow.Cells["Group"].Value);
+		}
+
+		[Fact]
+		public void BindingTheBoundListAgainKeepsTheLayout_AListOfAnotherNameStartsItAfresh()
+		{
+			UltraGrid grid = Bind();
+			int layouts = 0;
+			grid.InitializeLayout += (s, e) => layouts++;
+			grid.DisplayLayout.Bands[0].Columns["Name"].Header.Caption = "Fruit";
+			grid.DataSource = grid.DataSource;
+			Assert.Equal(0, layouts);
+			Assert.Equal("Fruit", grid.DisplayLayout.Bands[0].Columns["Name"].Header.Caption);
+			DataTable other = ((DataTable)grid.DataSource).Copy();
+			other.TableName = "Other";
+			grid.DataSource = other;
+			Assert.Equal(1, layouts);
+			Assert.Equal("Name", grid.DisplayLayout.Bands[0].Columns["Name"].Header.Caption);
+		}
+
+		[Fact]
 		public void CellText_ShowsTheValueInTheColumnsFormat()
 		{
 			UltraGrid grid = Bind();

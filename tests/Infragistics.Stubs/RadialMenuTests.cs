@@ -38,6 +38,136 @@ namespace Infragistics.Stubs.Tests
 			return settings.Metrics;
 		}
 
+		/// <summary>Clicks the control at the point (its MouseClick handlers run).</summary>
+		private static void Click(Control control, PointF point)
+		{
+			typeof(Control).GetMethod("OnMouseClick", BindingFlags.Instance | BindingFlags.NonPublic)
+				.Invoke(control, new object[] { new MouseEventArgs(MouseButtons.Left, 1, (int)point.X, (int)point.Y, 0) });
+		}
+
+		/// <summary>The point of a 200 by 200 menu at the angle (degrees clockwise from the right) and distance from its centre.</summary>
+		private static PointF At(double degrees, double radius)
+		{
+			double a = degrees * Math.PI / 180;
+			return new PointF((float)(100 + radius * Math.Cos(a)), (float)(100 + radius * Math.Sin(a)));
+		}
+
+		[Fact]
+		public void Shown_AWedgeClickClicksItsTool_ItsRingOpensItsLevel_AndTheCentreGoesBack()
+		{
+			RadialMenuTool root = new RadialMenuTool("Root");
+			RadialMenuTool copy = new RadialMenuTool("Copy") { VisiblePosition = 2 };
+			copy.Tools.Add(new RadialMenuTool("Paste"));
+			root.Tools.Add(copy);
+			UltraRadialMenu menu = Menu(root);
+			string clicked = null;
+			menu.ToolClick += (s, e) => clicked = e.Tool.Key;
+			using (Form form = new Form { ClientSize = new Size(400, 400) })
+			{
+				form.Show();
+				menu.Show(form, form.PointToScreen(new Point(50, 60)));
+				Control view = menu.RadialMenuForm;
+				Assert.Same(form, view.Parent);
+				Assert.Equal(new Point(50, 60), view.Location);
+
+				Click(view, At(0, 0));
+				Assert.True(menu.Expanded);
+				// Wedge 2 of 4 runs from the bottom to the left; its ring part opens the tool's level.
+				Click(view, At(135, 50));
+				Assert.Equal("Copy", clicked);
+				Click(view, At(135, 90));
+				Assert.Same(copy, menu.CenterTool);
+				Click(view, At(-45, 50));
+				Assert.Equal("Paste", clicked);
+				Click(view, At(0, 0));
+				Assert.Same(root, menu.CenterTool);
+				Assert.True(menu.Expanded);
+			}
+		}
+
+		[Fact]
+		public void Shown_AGaugeLevelPicksTheValueAtTheClickedAngle_BetweenUnevenTicks()
+		{
+			RadialMenuTool root = new RadialMenuTool("Root");
+			RadialMenuNumericTool size = new RadialMenuNumericTool("Size");
+			RadialMenuNumericGaugeTool gauge = new RadialMenuNumericGaugeTool();
+			foreach (int value in new[] { 9, 9, 11, 13, 16, 20, 26, 36, 72 })
+				gauge.Tickmarks.Add(value);
+			size.Tools.Add(gauge);
+			root.Tools.Add(size);
+			UltraRadialMenu menu = Menu(root, 8);
+			int changed = 0;
+			menu.ToolValueChanged += (s, e) => changed++;
+			using (Form form = new Form { ClientSize = new Size(400, 400) })
+			{
+				form.Show();
+				menu.Show(form, form.PointToScreen(Point.Empty));
+				menu.Expanded = true;
+				size.PerformDrillDown(false);
+
+				// A tick a wedge, clockwise from the top: the fifth (16) is at the bottom, and halfway to the sixth (20) is 18.
+				Click(menu.RadialMenuForm, At(90, 50));
+				Assert.Equal(16, size.Value);
+				Click(menu.RadialMenuForm, At(112.5, 50));
+				Assert.Equal(18, gauge.Value);
+				Assert.Equal(2, changed);
+			}
+		}
+
+		[Fact]
+		public void Shown_AListToolsRingOpensItsList_APickedItemIsCommittedAndTheMenuGoesBack()
+		{
+			RadialMenuTool root = new RadialMenuTool("Root");
+			RadialMenuListTool fonts = new RadialMenuListTool("Fonts");
+			fonts.ValueList.ValueListItems.Add("Arial");
+			fonts.ValueList.ValueListItems.Add("Calibri");
+			root.Tools.Add(fonts);
+			UltraRadialMenu menu = Menu(root);
+			object committed = null;
+			menu.ListToolSelectedValueCommitted += (s, e) => committed = fonts.SelectedValue;
+			using (Form form = new Form { ClientSize = new Size(400, 400) })
+			{
+				form.Show();
+				menu.Show(form, form.PointToScreen(Point.Empty));
+				menu.Expanded = true;
+				Click(menu.RadialMenuForm, At(-45, 90));
+				Assert.True(fonts.ValueList.IsDroppedDown);
+				Assert.Same(fonts, menu.CenterTool);
+
+				ToolStripDropDown drop = (ToolStripDropDown)typeof(ValueList).GetField("dropDown", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(fonts.ValueList);
+				ListBox list = (ListBox)((ToolStripControlHost)drop.Items[0]).Control;
+				Assert.Equal(new[] { "Arial", "Calibri" }, list.Items.Cast<string>().ToArray());
+				list.SelectedIndex = 1;
+				Click(list, new PointF(5, 5));
+				Assert.Equal("Calibri", committed);
+				Assert.False(fonts.ValueList.IsDroppedDown);
+				Assert.Same(root, menu.CenterTool);
+			}
+		}
+
+		[Fact]
+		public void SaveAsXml_LoadFromXml_BringBackEnabledKeyTipAndTheGaugeValue()
+		{
+			RadialMenuTool root = new RadialMenuTool("Root");
+			root.Tools.Add(new RadialMenuColorTool("Fill", Color.Yellow) { Enabled = false, KeyTip = "F" });
+			RadialMenuNumericGaugeTool gauge = new RadialMenuNumericGaugeTool("Gauge") { Value = 12 };
+			gauge.Tickmarks.Add(9).ShowLabel = false;
+			root.Tools.Add(gauge);
+			UltraRadialMenu menu = Menu(root);
+			string file = System.IO.Path.GetTempFileName();
+			menu.SaveAsXml(file);
+			menu.CenterTool = null;
+			menu.LoadFromXml(file);
+			System.IO.File.Delete(file);
+
+			RadialMenuTool fill = menu.CenterTool.Tools["Fill"];
+			Assert.False(fill.Enabled);
+			Assert.Equal("F", fill.KeyTip);
+			RadialMenuNumericGaugeTool loaded = (RadialMenuNumericGaugeTool)menu.CenterTool.Tools["Gauge"];
+			Assert.Equal(12, loaded.Value);
+			Assert.False(loaded.Tickmarks[0].ShowLabel);
+		}
+
 		[Fact]
 		public void Mappings_LoadTheDefaultsOnFirstUse()
 		{

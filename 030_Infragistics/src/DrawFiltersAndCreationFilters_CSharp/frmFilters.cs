@@ -626,7 +626,7 @@ namespace DrawFiltersAndCreationFilters_CSharp
             if (this.chkBasicDrawFilterShowImage.Checked)
             {
                 // The image is looked up one directory above the executable's folder.
-                string path = Application.StartupPath + "\\..\\money.bmp";
+                string path = Application.StartupPath + "/../money.bmp";
 
                 if (System.IO.File.Exists(path))
                     labelBasicDrawFilter.Appearance.Image = Image.FromFile(path);

@@ -1441,14 +1441,14 @@ namespace Infragistics.Win.UltraWinRadialMenu.Shared
                     int tickRecords = System.Math.Min(this.TickmarkCount, mm.WedgeCount + 1);
                     float distOfValueFromWedgePoint = 0;
                     int currIndex = 0;
+                    angleInRadians = (float)WedgeMetricsUtilities.NormalizeRadians(angleInRadians);
                     for (int i = 0; i < tickRecords; i++)
                     {
                         TickmarkMetrics tm = this.GetTickmarkMetrics(i);
-                        float tmBegin = tm.StartingAngleInRadians;
+                        float tmBegin = (float)WedgeMetricsUtilities.NormalizeRadians(tm.StartingAngleInRadians);
 
-                        // Only the end angle is normalized, so a segment that crosses the wrap
-                        // point ends up with tmEnd below tmBegin. The branch below handles that
-                        // case.
+                        // The angles are normalized, so a segment that crosses the wrap point
+                        // ends up with tmEnd below tmBegin. The branch below handles that case.
                         float tmEnd = (float)WedgeMetricsUtilities.NormalizeRadians(tm.EndingAngleInRadians);
 
                         if ((angleInRadians >= tmBegin && angleInRadians <= tmEnd))

@@ -51,18 +51,18 @@ namespace Infragistics.Win
         private object image;
         private Image imageBackground;
 
-        /// <summary>An animated image set here starts playing (see AnimatedImageManager).</summary>
+        /// <summary>An animated image set here starts playing (see AnimatedImageManager); a change raises Changed.</summary>
         public object Image
         {
             get { return this.image; }
-            set { this.image = value; AnimatedImageManager.Animate(value as Image); }
+            set { if (this.image == value) return; this.image = value; AnimatedImageManager.Animate(value as Image); this.OnChanged(); }
         }
 
-        /// <summary>An animated image set here starts playing (see AnimatedImageManager).</summary>
+        /// <summary>An animated image set here starts playing (see AnimatedImageManager); a change raises Changed.</summary>
         public override Image ImageBackground
         {
             get { return this.imageBackground; }
-            set { this.imageBackground = value; AnimatedImageManager.Animate(value); }
+            set { if (this.imageBackground == value) return; this.imageBackground = value; AnimatedImageManager.Animate(value); this.OnChanged(); }
         }
         public Image ImageBackgroundDisabled { get; set; }
         public ImageBackgroundStretchMargins ImageBackgroundStretchMargins { get; set; }

@@ -3,7 +3,9 @@ using System;
 
 namespace Infragistics.Win
 {
+	/// <summary>A property grid lists an appearance's settings under it (expandable).</summary>
 	[Serializable]
+	[System.ComponentModel.TypeConverter(typeof(System.ComponentModel.ExpandableObjectConverter))]
 	public abstract class AppearanceBase
 	{
 		public abstract System.Drawing.Image ImageBackground { get; set; }
@@ -33,7 +35,7 @@ namespace Infragistics.Win
 		[field: NonSerialized]
 		internal event EventHandler Changed;
 
-		private void OnChanged()
+		internal void OnChanged()
 		{
 			if (this.Changed != null)
 				this.Changed(this, EventArgs.Empty);

@@ -216,32 +216,39 @@ namespace Infragistics.Win
 				TextRenderer.DrawText(e.Graphics, text, e.Font, e.Bounds, fore, flags);
 				return;
 			}
-			Appearance highlight = selected && !format.AutoSuggestHighlightSelectedAppearance.ForeColor.IsEmpty ? format.AutoSuggestHighlightSelectedAppearance : format.AutoSuggestHighlightAppearance;
+			// In the selected item, what the selected appearance sets goes before the highlight appearance.
+			Appearance highlight = format.AutoSuggestHighlightAppearance;
+			Appearance chosen = selected ? format.AutoSuggestHighlightSelectedAppearance : highlight;
+			Color highlightBack = !chosen.BackColor.IsEmpty ? chosen.BackColor : highlight.BackColor;
+			Color highlightFore = !chosen.ForeColor.IsEmpty ? chosen.ForeColor : highlight.ForeColor;
 			string[] parts = { text.Substring(0, at), text.Substring(at, this.typed.Length), text.Substring(at + this.typed.Length) };
 			int x = e.Bounds.X + 2;
 			for (int i = 0; i < 3; i++)
 			{
-				using (Font font = i == 1 ? HighlightFont(e.Font, highlight.FontData) : (Font)e.Font.Clone())
+				using (Font font = i == 1 ? HighlightFont(e.Font, highlight.FontData, chosen.FontData) : (Font)e.Font.Clone())
 				{
 					Size size = TextRenderer.MeasureText(e.Graphics, parts[i], font, e.Bounds.Size, flags);
 					Rectangle bounds = new Rectangle(x, e.Bounds.Y, size.Width, e.Bounds.Height);
-					if (i == 1 && !highlight.BackColor.IsEmpty)
-						using (Brush back = new SolidBrush(highlight.BackColor))
+					if (i == 1 && !highlightBack.IsEmpty)
+						using (Brush back = new SolidBrush(highlightBack))
 							e.Graphics.FillRectangle(back, bounds);
-					TextRenderer.DrawText(e.Graphics, parts[i], font, bounds, i == 1 && !highlight.ForeColor.IsEmpty ? highlight.ForeColor : fore, flags);
+					TextRenderer.DrawText(e.Graphics, parts[i], font, bounds, i == 1 && !highlightFore.IsEmpty ? highlightFore : fore, flags);
 					x += size.Width;
 				}
 			}
 		}
 
-		/// <summary>The font with the styles the font data turns on or off.</summary>
-		private static Font HighlightFont(Font font, FontData data)
+		/// <summary>The font with the styles the font data (each in turn) turn on or off.</summary>
+		private static Font HighlightFont(Font font, params FontData[] datas)
 		{
 			FontStyle style = font.Style;
-			style = Apply(style, FontStyle.Bold, data.Bold);
-			style = Apply(style, FontStyle.Italic, data.Italic);
-			style = Apply(style, FontStyle.Underline, data.Underline);
-			style = Apply(style, FontStyle.Strikeout, data.Strikeout);
+			foreach (FontData data in datas)
+			{
+				style = Apply(style, FontStyle.Bold, data.Bold);
+				style = Apply(style, FontStyle.Italic, data.Italic);
+				style = Apply(style, FontStyle.Underline, data.Underline);
+				style = Apply(style, FontStyle.Strikeout, data.Strikeout);
+			}
 			return new Font(font, style);
 		}
 

@@ -14,14 +14,27 @@ namespace Infragistics.Win
 			Image pressedAndOverUnchecked, Image pressedAndOverChecked, Image pressedAndOverIndeterminate)
 		{
 			this.GlyphSize = glyphSize;
-			this.Images = new[] { disabledUnchecked, disabledChecked, disabledIndeterminate, normalUnchecked, normalChecked, normalIndeterminate,
+			this.Images = Copies(disabledUnchecked, disabledChecked, disabledIndeterminate, normalUnchecked, normalChecked, normalIndeterminate,
 				mouseOverUnchecked, mouseOverChecked, mouseOverIndeterminate, pressedUnchecked, pressedChecked, pressedIndeterminate,
-				pressedAndOverUnchecked, pressedAndOverChecked, pressedAndOverIndeterminate };
+				pressedAndOverUnchecked, pressedAndOverChecked, pressedAndOverIndeterminate);
 		}
 
 		public Size GlyphSize { get; private set; }
 
-		/// <summary>The fifteen images as given to the constructor.</summary>
+		/// <summary>Copies of the fifteen images given to the constructor, in their order.</summary>
 		internal Image[] Images { get; private set; }
+
+		/// <summary>Copies of the images: the glyph keeps its own, as callers may dispose theirs once it is made.</summary>
+		private static Image[] Copies(params Image[] images)
+		{
+			return System.Array.ConvertAll(images, image => image == null ? null : (Image)image.Clone());
+		}
+
+		/// <summary>The image for a visual state (0 Disabled, 1 Normal, 2 MouseOver, 3 Pressed, 4 PressedAndOver) and check state.</summary>
+		internal Image GetImage(int visualState, System.Windows.Forms.CheckState checkState)
+		{
+			int state = checkState == System.Windows.Forms.CheckState.Checked ? 1 : checkState == System.Windows.Forms.CheckState.Indeterminate ? 2 : 0;
+			return this.Images[visualState * 3 + state];
+		}
 	}
 }

@@ -11,5 +11,11 @@ namespace Infragistics.Win
 		}
 
 		public ICondition Condition { get; set; }
+
+		/// <summary>Met where its condition is not.</summary>
+		public bool MeetsCondition(object value)
+		{
+			return this.Condition == null || !this.Condition.MeetsCondition(value);
+		}
 	}
 }

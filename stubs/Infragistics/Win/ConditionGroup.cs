@@ -14,5 +14,11 @@ namespace Infragistics.Win
 		}
 
 		public LogicalOperator CombineOperator { get; set; }
+
+		/// <summary>Met where all its conditions are (AND), or any of them (OR).</summary>
+		public bool MeetsCondition(object value)
+		{
+			return this.CombineOperator == LogicalOperator.OR ? this.conditions.Exists(c => c.MeetsCondition(value)) : this.conditions.TrueForAll(c => c.MeetsCondition(value));
+		}
 	}
 }

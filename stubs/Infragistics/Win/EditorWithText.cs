@@ -26,6 +26,12 @@ namespace Infragistics.Win
 			}
 		}
 
+		/// <summary>Lends the editor the grid's editing box while the grid edits a cell with it (null when the edit ends); the grid stays no host.</summary>
+		internal void Lend(System.Windows.Forms.TextBox box)
+		{
+			this.textBox = box;
+		}
+
 		public override int SelectionStart
 		{
 			get { return this.TextBox.SelectionStart; }

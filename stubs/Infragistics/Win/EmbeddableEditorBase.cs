@@ -50,6 +50,34 @@ namespace Infragistics.Win
 
 		public EmbeddableUIElementBase ElementBeingEdited { get; protected set; }
 
+		/// <summary>Edits the value of the element's owner context (a host such as a grid cell calls it); OnAfterEnterEditMode then shows the editor's own editing parts.</summary>
+		public bool EnterEditMode(EmbeddableUIElementBase element)
+		{
+			if (element == null || this.IsInEditMode)
+				return false;
+			this.ElementBeingEdited = element;
+			this.OnAfterEnterEditMode();
+			return true;
+		}
+
+		/// <summary>Ends edit mode (the host reads Value first where it applies the changes); OnAfterExitEditMode takes the editing parts away.</summary>
+		public bool ExitEditMode(bool forceExit, bool applyChanges)
+		{
+			if (!this.IsInEditMode)
+				return true;
+			this.ElementBeingEdited = null;
+			this.OnAfterExitEditMode();
+			return true;
+		}
+
+		protected virtual void OnAfterEnterEditMode()
+		{
+		}
+
+		protected virtual void OnAfterExitEditMode()
+		{
+		}
+
 		/// <summary>The selection in the text being edited (kept as set).</summary>
 		public virtual int SelectionStart { get; set; }
 		public virtual int SelectionLength { get; set; }

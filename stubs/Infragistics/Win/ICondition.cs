@@ -5,6 +5,7 @@ namespace Infragistics.Win
 {
 	public interface ICondition
 	{
-
+		/// <summary>Whether the value meets the condition.</summary>
+		bool MeetsCondition(object value);
 	}
 }

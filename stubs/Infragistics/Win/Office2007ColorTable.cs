@@ -12,7 +12,7 @@ namespace Infragistics.Win
 
 		private static Office2007ColorScheme colorScheme;
 
-		/// <summary>The scheme all controls drawn in the Office 2007 look use (kept as set; the stand-in draws nothing with it);
+		/// <summary>The scheme all controls drawn in the Office 2007 look use (the ribbon of the default and Office 2007 styles is tinted by it);
 		/// a change raises ColorSchemeChanged.</summary>
 		public static Office2007ColorScheme ColorScheme
 		{

@@ -3,7 +3,7 @@ namespace Infragistics.Win
 {
 	public static class Office2010ColorTable
 	{
-		/// <summary>The scheme all controls drawn in the Office 2010 look use (kept as set; the stand-in draws nothing with it).</summary>
+		/// <summary>The scheme all controls drawn in the Office 2010 look use (the ribbon of the Office 2010 style is tinted by it).</summary>
 		public static Office2010ColorScheme ColorScheme { get; set; }
 	}
 }

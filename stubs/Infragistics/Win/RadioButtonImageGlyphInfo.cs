@@ -14,13 +14,25 @@ namespace Infragistics.Win
 			Image pressedAndOverUnchecked, Image pressedAndOverChecked)
 		{
 			this.GlyphSize = glyphSize;
-			this.Images = new[] { disabledUnchecked, disabledChecked, normalUnchecked, normalChecked, mouseOverUnchecked, mouseOverChecked,
-				pressedUnchecked, pressedChecked, pressedAndOverUnchecked, pressedAndOverChecked };
+			this.Images = Copies(disabledUnchecked, disabledChecked, normalUnchecked, normalChecked, mouseOverUnchecked, mouseOverChecked,
+				pressedUnchecked, pressedChecked, pressedAndOverUnchecked, pressedAndOverChecked);
 		}
 
 		public Size GlyphSize { get; private set; }
 
-		/// <summary>The ten images as given to the constructor.</summary>
+		/// <summary>Copies of the ten images given to the constructor, in their order.</summary>
 		internal Image[] Images { get; private set; }
+
+		/// <summary>Copies of the images: the glyph keeps its own, as callers may dispose theirs once it is made.</summary>
+		private static Image[] Copies(params Image[] images)
+		{
+			return System.Array.ConvertAll(images, image => image == null ? null : (Image)image.Clone());
+		}
+
+		/// <summary>The image for a visual state (0 Disabled, 1 Normal, 2 MouseOver, 3 Pressed, 4 PressedAndOver), checked or not.</summary>
+		internal Image GetImage(int visualState, bool isChecked)
+		{
+			return this.Images[visualState * 2 + (isChecked ? 1 : 0)];
+		}
 	}
 }

@@ -15,5 +15,11 @@ namespace Infragistics.Win
 		public object MinimumValue { get; set; }
 		public object MaximumValue { get; set; }
 		public Type DataType { get; set; }
+
+		/// <summary>Met where the value, as the data type, lies between the bounds (both included).</summary>
+		public bool MeetsCondition(object value)
+		{
+			return OperatorCondition.Compare(value, this.MinimumValue, this.DataType) >= 0 && OperatorCondition.Compare(value, this.MaximumValue, this.DataType) <= 0;
+		}
 	}
 }

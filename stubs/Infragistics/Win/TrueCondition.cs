@@ -5,6 +5,9 @@ namespace Infragistics.Win
 {
 	public class TrueCondition : ICondition
 	{
-
+		public bool MeetsCondition(object value)
+		{
+			return true;
+		}
 	}
 }

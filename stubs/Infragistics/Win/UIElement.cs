@@ -183,10 +183,17 @@ namespace Infragistics.Win
 		{
 			for (UIElement element = this; element != null; element = checkParentElementContexts ? element.parent : null)
 			{
-				if (type.IsInstanceOfType(element.PrimaryContext))
-					return element.PrimaryContext;
+				object context = element.GetOwnContext(type);
+				if (context != null)
+					return context;
 			}
 			return null;
+		}
+
+		/// <summary>The element's own context of the type: its primary context where that is of the type (an element may give more).</summary>
+		internal virtual object GetOwnContext(Type type)
+		{
+			return type.IsInstanceOfType(this.PrimaryContext) ? this.PrimaryContext : null;
 		}
 
 		public UIElement GetAncestor(Type type)

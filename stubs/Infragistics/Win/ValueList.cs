@@ -79,10 +79,12 @@ namespace Infragistics.Win
 			return null;
 		}
 
-		/// <summary>The stand-in list never drops down.</summary>
+		private System.Windows.Forms.ToolStripDropDown dropDown;
+
+		/// <summary>Whether the list's drop-down (IValueList.DropDown) is open.</summary>
 		public bool IsDroppedDown
 		{
-			get { return false; }
+			get { return this.dropDown != null; }
 		}
 
 		/// <summary>No drop-down to scroll in the stand-in.</summary>
@@ -127,14 +129,56 @@ namespace Infragistics.Win
 				this.owner = null;
 		}
 
-		/// <summary>The stand-in list has no drop-down to open.</summary>
+		/// <summary>Opens a plain list of the items below the screen rect: a picked item becomes the selected one and the owner is told (selected item changed, committed); closing tells the owner (OnCloseUp).</summary>
 		bool IValueList.DropDown(System.Drawing.Rectangle rect, int selectedItemIndex, string text)
 		{
-			return false;
+			if (this.dropDown != null)
+				return true;
+			System.Windows.Forms.ListBox list = new System.Windows.Forms.ListBox { IntegralHeight = false };
+			foreach (ValueListItem item in this.valueListItems)
+				list.Items.Add(item.DisplayText ?? System.Convert.ToString(item.DataValue));
+			int rows = System.Math.Max(1, System.Math.Min(this.valueListItems.Count, this.MaxDropDownItems > 0 ? this.MaxDropDownItems : 8));
+			list.Size = this.PreferredDropDownSize.IsEmpty ? new System.Drawing.Size(rect.Width, list.ItemHeight * rows + 4) : this.PreferredDropDownSize;
+			if (selectedItemIndex >= 0 && selectedItemIndex < list.Items.Count)
+				list.SelectedIndex = selectedItemIndex;
+			System.Windows.Forms.ToolStripDropDown drop = new System.Windows.Forms.ToolStripDropDown { Padding = System.Windows.Forms.Padding.Empty };
+			drop.Items.Add(new System.Windows.Forms.ToolStripControlHost(list) { Margin = System.Windows.Forms.Padding.Empty, Padding = System.Windows.Forms.Padding.Empty, AutoSize = false, Size = list.Size });
+			System.Action pick = () =>
+			{
+				if (list.SelectedIndex >= 0)
+				{
+					this.SelectedIndex = list.SelectedIndex;
+					if (this.owner != null)
+						this.owner.OnSelectedItemChanged();
+					if (this.owner != null)
+						this.owner.OnSelectionChangeCommitted();
+				}
+				drop.Close();
+			};
+			list.MouseClick += (s, e) => pick();
+			list.KeyDown += (s, e) =>
+			{
+				if (e.KeyCode == System.Windows.Forms.Keys.Enter)
+					pick();
+				else if (e.KeyCode == System.Windows.Forms.Keys.Escape)
+					drop.Close();
+			};
+			drop.Closed += (s, e) =>
+			{
+				this.dropDown = null;
+				if (this.owner != null)
+					this.owner.OnCloseUp();
+			};
+			this.dropDown = drop;
+			drop.Show(new System.Drawing.Point(rect.Left, rect.Bottom));
+			list.Focus();
+			return true;
 		}
 
 		void IValueList.CloseUp()
 		{
+			if (this.dropDown != null)
+				this.dropDown.Close();
 		}
 
 		private int selectedIndex = -1;

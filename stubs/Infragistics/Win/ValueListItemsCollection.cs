@@ -24,11 +24,35 @@ namespace Infragistics.Win
 			}
 		}
 
+		/// <summary>Called when items are added, removed or replaced (an option set draws them again).</summary>
+		internal System.Action Changed;
+
 		protected override void InsertItem(int index, ValueListItem item)
 		{
 			if (item != null)
 				item.Collection = this;
 			base.InsertItem(index, item);
+			this.Changed?.Invoke();
+		}
+
+		protected override void RemoveItem(int index)
+		{
+			base.RemoveItem(index);
+			this.Changed?.Invoke();
+		}
+
+		protected override void ClearItems()
+		{
+			base.ClearItems();
+			this.Changed?.Invoke();
+		}
+
+		protected override void SetItem(int index, ValueListItem item)
+		{
+			if (item != null)
+				item.Collection = this;
+			base.SetItem(index, item);
+			this.Changed?.Invoke();
 		}
 
 		/// <summary>Adds an item whose data value is its display text.</summary>

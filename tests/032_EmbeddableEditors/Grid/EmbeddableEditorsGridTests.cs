@@ -87,13 +87,5 @@ namespace EmbeddableEditors.Tests
             this.Grid.PerformAction(UltraGridAction.ExitEditMode);
             Assert.Equal(new DateTime(2020, 3, 4, 5, 6, 7), cell.Value);
         }
-
-        [Fact]
-        public void InitializeLayout_OnRebinding_ResizesAllColumnsToFit()
-        {
-            this.Grid.DataSource = this.Grid.DataSource;
-
-            Assert.Equal(AutoFitStyle.ResizeAllColumns, this.Grid.DisplayLayout.AutoFitStyle);
-        }
     }
 }

@@ -274,10 +274,25 @@ namespace Infragistics.Documents.Excel
 			CellFillRectangularGradient rectangular = fill as CellFillRectangularGradient;
 			if (pattern != null && pattern.PatternStyle != FillPatternStyle.None)
 			{
-				DocumentFormat.OpenXml.Spreadsheet.PatternFill patternFill = new DocumentFormat.OpenXml.Spreadsheet.PatternFill { PatternType = DocumentFormat.OpenXml.Spreadsheet.PatternValues.Solid };
-				// A solid fill shows its pattern color; a fill made of one color shows that color.
-				patternFill.AppendChild(ToColor(new DocumentFormat.OpenXml.Spreadsheet.ForegroundColor(), pattern.PatternColorInfo ?? pattern.BackgroundColorInfo));
-				if (pattern.BackgroundColorInfo != null)
+				// The pattern types in FillPatternStyle's order.
+				DocumentFormat.OpenXml.Spreadsheet.PatternValues[] types =
+				{
+					DocumentFormat.OpenXml.Spreadsheet.PatternValues.None, DocumentFormat.OpenXml.Spreadsheet.PatternValues.Solid,
+					DocumentFormat.OpenXml.Spreadsheet.PatternValues.MediumGray, DocumentFormat.OpenXml.Spreadsheet.PatternValues.DarkGray,
+					DocumentFormat.OpenXml.Spreadsheet.PatternValues.LightGray, DocumentFormat.OpenXml.Spreadsheet.PatternValues.DarkHorizontal,
+					DocumentFormat.OpenXml.Spreadsheet.PatternValues.DarkVertical, DocumentFormat.OpenXml.Spreadsheet.PatternValues.DarkDown,
+					DocumentFormat.OpenXml.Spreadsheet.PatternValues.DarkUp, DocumentFormat.OpenXml.Spreadsheet.PatternValues.DarkGrid,
+					DocumentFormat.OpenXml.Spreadsheet.PatternValues.DarkTrellis, DocumentFormat.OpenXml.Spreadsheet.PatternValues.LightHorizontal,
+					DocumentFormat.OpenXml.Spreadsheet.PatternValues.LightVertical, DocumentFormat.OpenXml.Spreadsheet.PatternValues.LightDown,
+					DocumentFormat.OpenXml.Spreadsheet.PatternValues.LightUp, DocumentFormat.OpenXml.Spreadsheet.PatternValues.LightGrid,
+					DocumentFormat.OpenXml.Spreadsheet.PatternValues.LightTrellis, DocumentFormat.OpenXml.Spreadsheet.PatternValues.Gray125,
+					DocumentFormat.OpenXml.Spreadsheet.PatternValues.Gray0625,
+				};
+				bool solid = pattern.PatternStyle == FillPatternStyle.Solid;
+				DocumentFormat.OpenXml.Spreadsheet.PatternFill patternFill = new DocumentFormat.OpenXml.Spreadsheet.PatternFill { PatternType = types[(int)pattern.PatternStyle] };
+				// A solid fill shows its background color (or its only color); a pattern is drawn in its pattern color over the background color.
+				patternFill.AppendChild(ToColor(new DocumentFormat.OpenXml.Spreadsheet.ForegroundColor(), solid ? pattern.BackgroundColorInfo ?? pattern.PatternColorInfo : pattern.PatternColorInfo ?? pattern.BackgroundColorInfo));
+				if (!solid && pattern.BackgroundColorInfo != null)
 					patternFill.AppendChild(ToColor(new DocumentFormat.OpenXml.Spreadsheet.BackgroundColor(), pattern.BackgroundColorInfo));
 				return new DocumentFormat.OpenXml.Spreadsheet.Fill(patternFill);
 			}

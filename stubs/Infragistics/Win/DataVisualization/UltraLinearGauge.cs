@@ -7,10 +7,16 @@ namespace Infragistics.Win.DataVisualization
 {
     public class UltraLinearGauge : Control, ISupportInitialize
     {
-        public double Value { get; set; }
-        public double MinimumValue { get; set; }
-        public double MaximumValue { get; set; } = 100;
-        public double Interval { get; set; }
+        private double value;
+        private double minimumValue;
+        private double maximumValue = 100;
+        private double interval;
+
+        // A new value or scale shows at once (the plain drawing below is made again).
+        public double Value { get { return this.value; } set { this.value = value; this.Invalidate(); } }
+        public double MinimumValue { get { return this.minimumValue; } set { this.minimumValue = value; this.Invalidate(); } }
+        public double MaximumValue { get { return this.maximumValue; } set { this.maximumValue = value; this.Invalidate(); } }
+        public double Interval { get { return this.interval; } set { this.interval = value; this.Invalidate(); } }
         public double MinorTickCount { get; set; }
         public LinearScaleOrientation Orientation { get; set; }
         public bool IsScaleInverted { get; set; }

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): an editor showing formatted text.
+// Stand-in for the vendor control library (not its code): an editor showing formatted text (its markup as typed); unless ReadOnly, a click edits it in a text box laid over it.
 using System;
 
 namespace Infragistics.Win.FormattedLinkLabel
@@ -25,6 +25,27 @@ namespace Infragistics.Win.FormattedLinkLabel
 			base.OnTextChanged(e);
 			if (this.ValueChanged != null)
 				this.ValueChanged(this, EventArgs.Empty);
+		}
+
+		private System.Windows.Forms.TextBox editor;
+
+		/// <summary>Edits the value in a multiline text box over the editor: each change is the value, leaving the box ends the edit.</summary>
+		protected override void OnClick(EventArgs e)
+		{
+			base.OnClick(e);
+			if (this.ReadOnly || !this.Enabled || this.editor != null)
+				return;
+			this.editor = new System.Windows.Forms.TextBox { Multiline = true, AcceptsReturn = true, Dock = System.Windows.Forms.DockStyle.Fill, Text = this.Text };
+			this.editor.TextChanged += (sender, args) => this.Text = this.editor.Text;
+			this.editor.Leave += (sender, args) =>
+			{
+				System.Windows.Forms.TextBox box = this.editor;
+				this.editor = null;
+				this.BeginInvoke((Action)(() => { this.Controls.Remove(box); box.Dispose(); }));
+			};
+			this.Controls.Add(this.editor);
+			this.editor.Focus();
+			this.editor.SelectionStart = this.editor.TextLength;
 		}
 	}
 }

@@ -27,5 +27,16 @@ namespace Infragistics.Win.Misc
 
         /// <summary>The space around the button's content (a size, not a WinForms Padding).</summary>
         public new System.Drawing.Size Padding { get; set; }
+
+        /// <summary>
+        /// Mono's button lays its text out whole lines only, so a button lower than about 22 pixels shows no
+        /// text at all: the button draws its text whatever its height (clipped to its face).
+        /// </summary>
+        public UltraButton()
+        {
+            System.Reflection.FieldInfo flags = typeof(ButtonBase).GetField("text_format_flags", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
+            if (flags != null)
+                flags.SetValue(this, (TextFormatFlags)flags.GetValue(this) & ~(TextFormatFlags)0x2000);
+        }
     }
 }

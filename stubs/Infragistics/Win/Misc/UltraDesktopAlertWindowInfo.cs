@@ -27,7 +27,7 @@ namespace Infragistics.Win.Misc
 		public Rectangle Bounds { get; private set; }
 		public DesktopAlertVisibleButtonsCollection VisibleAlertButtons { get; private set; }
 
-		/// <summary>The window (the stand-in opens none on screen).</summary>
+		/// <summary>The window on screen (a plain top-most form).</summary>
 		public Control DesktopAlertWindow { get; internal set; }
 	}
 }

@@ -6,7 +6,30 @@ namespace Infragistics.Win.Misc
 {
     public class UltraLabel : Label
     {
-        public Appearance Appearance { get; set; } = new Appearance();
+        private Appearance appearance;
+
+        /// <summary>Where no appearance fills it, the label shows what lies behind it.</summary>
+        public UltraLabel()
+        {
+            this.BackColor = Color.Transparent;
+        }
+
+        /// <summary>The label's look: back colours (a gradient), fore colour, bold font and image are drawn; a change draws the label again.</summary>
+        public Appearance Appearance
+        {
+            get
+            {
+                if (this.appearance == null)
+                    this.Appearance = new Appearance();
+                return this.appearance;
+            }
+            set
+            {
+                this.appearance = value ?? new Appearance();
+                this.appearance.Changed += (sender, e) => this.Invalidate();
+                this.Invalidate();
+            }
+        }
         public bool UseAppStyling { get; set; } = true;
         /// <summary>The label's padding is a horizontal and vertical extent.</summary>
         public new Size Padding { get; set; }
@@ -19,7 +42,14 @@ namespace Infragistics.Win.Misc
         public TextRenderingMode TextRenderingMode { get; set; }
         public UIElementBorderStyle BorderStyleInner { get; set; }
         public Appearance HotTrackAppearance { get; set; } = new Appearance();
-        public DefaultableBoolean UseHotTracking { get; set; }
+        private DefaultableBoolean useHotTracking;
+
+        /// <summary>While True, the HotTrackAppearance's settings are drawn over the Appearance's when the mouse is over the label.</summary>
+        public DefaultableBoolean UseHotTracking
+        {
+            get { return this.useHotTracking; }
+            set { this.useHotTracking = value; this.Invalidate(); }
+        }
         public DefaultableBoolean UseOsThemes { get; set; }
         /// <summary>The application style's style set the label takes its look from.</summary>
         public string StyleSetName { get; set; }
@@ -60,14 +90,87 @@ namespace Infragistics.Win.Misc
             this.MainUIElement.DirtyChildElements(true);
         }
 
-        /// <summary>Without filters, a plain label; with one, the background and then each element: a text (unless the draw filter draws it) or a button.</summary>
+        private bool mouseOver;
+
+        protected override void OnMouseEnter(System.EventArgs e)
+        {
+            base.OnMouseEnter(e);
+            this.mouseOver = true;
+            this.Invalidate();
+        }
+
+        protected override void OnMouseLeave(System.EventArgs e)
+        {
+            base.OnMouseLeave(e);
+            this.mouseOver = false;
+            this.Invalidate();
+        }
+
+        /// <summary>The setting of the hot-track appearance while the label is hot-tracked and that one sets it, else of the Appearance.</summary>
+        private T Look<T>(System.Func<Appearance, T> setting, System.Func<T, bool> isSet)
+        {
+            if (this.mouseOver && this.useHotTracking == DefaultableBoolean.True && this.HotTrackAppearance != null && isSet(setting(this.HotTrackAppearance)))
+                return setting(this.HotTrackAppearance);
+            return setting(this.Appearance);
+        }
+
+        private bool LookIsBold
+        {
+            get { return this.Look(a => a.FontData.Bold == DefaultableBoolean.True || a.FontData.BoldAsString == "True", bold => bold); }
+        }
+
+        /// <summary>The appearance's back colour fills the label, blended to BackColor2 in the BackGradientStyle's direction.</summary>
+        protected override void OnPaintBackground(PaintEventArgs e)
+        {
+            base.OnPaintBackground(e);
+            Color back = this.Look(a => a.BackColor, c => !c.IsEmpty), back2 = this.Look(a => a.BackColor2, c => !c.IsEmpty);
+            GradientStyle style = this.Look(a => a.BackGradientStyle, g => g != GradientStyle.Default);
+            Rectangle r = this.ClientRectangle;
+            if (back.IsEmpty || r.Width <= 0 || r.Height <= 0)
+                return;
+            string name = style.ToString();
+            if (back2.IsEmpty || style == GradientStyle.None || style == GradientStyle.Default)
+                using (SolidBrush brush = new SolidBrush(back))
+                    e.Graphics.FillRectangle(brush, r);
+            else
+                using (System.Drawing.Drawing2D.LinearGradientBrush brush = new System.Drawing.Drawing2D.LinearGradientBrush(r, back, back2,
+                    name.StartsWith("Horizontal") || name.Contains("Left") || name.Contains("Right") ? System.Drawing.Drawing2D.LinearGradientMode.Horizontal
+                    : name == "ForwardDiagonal" ? System.Drawing.Drawing2D.LinearGradientMode.ForwardDiagonal
+                    : name == "BackwardDiagonal" ? System.Drawing.Drawing2D.LinearGradientMode.BackwardDiagonal : System.Drawing.Drawing2D.LinearGradientMode.Vertical))
+                    e.Graphics.FillRectangle(brush, r);
+        }
+
+        /// <summary>Without filters, a plain label (in the appearance's fore colour and bold font, its image left of the text, where set);
+        /// with one, the background and then each element: a text (unless the draw filter draws it) or a button.</summary>
         protected override void OnPaint(PaintEventArgs e)
         {
+            Image image = this.Appearance.Image as Image;
             if (this.drawFilter == null && this.creationFilter == null)
             {
-                base.OnPaint(e);
+                Color fore = this.Look(a => a.ForeColor, c => !c.IsEmpty);
+                bool bold = this.LookIsBold;
+                Font font = AppearancePainting.CreateFont(this.Font, this.Appearance.FontData);
+                if (image == null && fore.IsEmpty && !bold && font == null)
+                {
+                    base.OnPaint(e);
+                    return;
+                }
+                Rectangle r = this.ClientRectangle;
+                if (image != null)
+                {
+                    e.Graphics.DrawImage(image, r.X + 2, r.Y + (r.Height - image.Height) / 2, image.Width, image.Height);
+                    r = Rectangle.FromLTRB(r.X + image.Width + 4, r.Y, r.Right, r.Bottom);
+                }
+                string align = this.TextAlign.ToString();
+                TextFormatFlags flags = TextFormatFlags.WordBreak | (align.EndsWith("Center") ? TextFormatFlags.HorizontalCenter : align.EndsWith("Right") ? TextFormatFlags.Right : TextFormatFlags.Left)
+                    | (align.StartsWith("Middle") ? TextFormatFlags.VerticalCenter : align.StartsWith("Bottom") ? TextFormatFlags.Bottom : TextFormatFlags.Top);
+                using (font)
+                using (Font boldFont = bold ? new Font(font ?? this.Font, FontStyle.Bold) : null)
+                    TextRenderer.DrawText(e.Graphics, this.Text, boldFont ?? font ?? this.Font, r, !this.Enabled ? SystemColors.GrayText : fore.IsEmpty ? this.ForeColor : fore, flags);
                 return;
             }
+            if (image != null)
+                e.Graphics.DrawImage(image, 2, (this.ClientSize.Height - image.Height) / 2, image.Width, image.Height);
             UIElement main = this.MainUIElement;
             main.VerifyChildElements(true);
             this.PaintElements(e.Graphics, main);

@@ -10,6 +10,7 @@ namespace Infragistics.Win.UltraMessageBox
 	/// <summary>
 	/// Caption, header, icon and (formatted) text, the buttons of the info's MessageBoxButtons aligned as asked with its default button
 	/// taking Enter, a Help button that opens the info's help, and the footer with its image; each area in the colours of its appearance.
+	/// The Vista style shows the header (in blue, not bold) and the text on a window-coloured band above the buttons.
 	/// </summary>
 	internal class UltraMessageBoxDialog : Form
 	{
@@ -24,10 +25,12 @@ namespace Infragistics.Win.UltraMessageBox
 			Colour(this, managerAppearance);
 			Colour(this, info.Appearance);
 			int y = 0;
+			bool vista = info.Style == MessageBoxStyle.Vista;
+			Color band = vista ? SystemColors.Window : Color.Empty;
 			if (!string.IsNullOrEmpty(info.Header))
-				y = this.AddArea(new Label { Text = info.Header, Font = new Font(this.Font.FontFamily, this.Font.Size + 3, FontStyle.Bold) }, null, y, info.HeaderAppearance);
+				y = this.AddArea(new Label { Text = info.Header, Font = new Font(this.Font.FontFamily, this.Font.Size + 3, vista ? FontStyle.Regular : FontStyle.Bold), ForeColor = vista ? Color.FromArgb(0, 51, 153) : this.ForeColor }, null, y, info.HeaderAppearance, band);
 			Image icon = IconImage(info.Icon);
-			y = this.AddArea(new UltraFormattedLinkLabel { Value = info.TextFormatted ?? info.Text ?? string.Empty }, icon, y, info.ContentAreaAppearance);
+			y = this.AddArea(new UltraFormattedLinkLabel { Value = info.TextFormatted ?? info.Text ?? string.Empty }, icon, y, info.ContentAreaAppearance, band);
 			y = this.AddButtons(info, managerButtonAlignment, y);
 			string footer = info.FooterFormatted ?? info.Footer;
 			if (!string.IsNullOrEmpty(footer))
@@ -36,9 +39,11 @@ namespace Infragistics.Win.UltraMessageBox
 		}
 
 		/// <summary>A band of the dialog holding the text (and image on its left), as high as the text wraps; returns the band's bottom.</summary>
-		private int AddArea(Label label, Image image, int top, Appearance appearance)
+		private int AddArea(Label label, Image image, int top, Appearance appearance, Color back = default(Color))
 		{
 			Panel area = new Panel { Location = new Point(0, top), Width = DialogWidth };
+			if (!back.IsEmpty)
+				area.BackColor = back;
 			Colour(area, appearance);
 			int left = 12;
 			if (image != null)

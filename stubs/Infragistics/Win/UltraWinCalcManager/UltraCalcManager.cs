@@ -191,7 +191,7 @@ namespace Infragistics.Win.UltraWinCalcManager
 		/// Replaces the column references of a grid formula: [Key] is the cell of the row (at index), [Key(-1)] of
 		/// the row that many rows above or below (#REF! past either end, which IsError detects), [Key(*)] all the
 		/// rows' cells; with no row (index -1, a summary) [Key] is all the rows' cells, as a list of numbers for
-		/// functions such as sum, average, max and min. A cell holding no number leaves resolved false.
+		/// functions such as sum, average, max and min. An empty cell is 0; a cell holding no number leaves resolved false.
 		/// </summary>
 		private static string ResolveColumnReferences(string expression, Infragistics.Win.UltraWinGrid.UltraGridBand band, System.Collections.Generic.List<Infragistics.Win.UltraWinGrid.UltraGridRow> rows, int index, ref bool resolved)
 		{
@@ -218,7 +218,11 @@ namespace Infragistics.Win.UltraWinCalcManager
 				if (target < 0 || target >= rows.Count)
 					return "#REF!";
 				double number;
-				if (!TryGetCellNumber(rows[target].Cells[column].Value, out number))
+				object value = rows[target].Cells[column].Value;
+				// An empty cell counts as 0, as a blank cell does in arithmetic.
+				if (value == null || value is DBNull)
+					return "0";
+				if (!TryGetCellNumber(value, out number))
 				{
 					all = false;
 					return "0";

@@ -10,10 +10,12 @@ namespace Infragistics.Win.UltraWinCarousel
 
 		public CarouselPath()
 		{
+			this.opacityStops.Changed += (sender, e) => this.OnChanged();
+			this.scalingStops.Changed += (sender, e) => this.OnChanged();
 		}
 
 		/// <summary>A named path through the points (types as in a GraphicsPath).</summary>
-		public CarouselPath(string name, PointF[] points, byte[] types)
+		public CarouselPath(string name, PointF[] points, byte[] types) : this()
 		{
 			this.Name = name;
 			this.pathData.Points = points;
@@ -28,8 +30,27 @@ namespace Infragistics.Win.UltraWinCarousel
 			get { return this.pathData; }
 		}
 
+		/// <summary>Raised after the item slots, margin or stops change (the carousel showing the path repaints).</summary>
+		internal event System.EventHandler Changed;
+
+		private void OnChanged()
+		{
+			if (this.Changed != null)
+				this.Changed(this, System.EventArgs.Empty);
+		}
+
+		private System.Windows.Forms.Padding pathMargin;
+
 		/// <summary>The space kept free around the path.</summary>
-		public System.Windows.Forms.Padding PathMargin { get; set; }
+		public System.Windows.Forms.Padding PathMargin
+		{
+			get { return this.pathMargin; }
+			set
+			{
+				this.pathMargin = value;
+				this.OnChanged();
+			}
+		}
 
 		/// <summary>Removes the scaling stops set on the path.</summary>
 		public void ResetScalingStops()
@@ -45,8 +66,18 @@ namespace Infragistics.Win.UltraWinCarousel
 
 		public string Name { get; set; }
 
+		private int itemSlots;
+
 		/// <summary>How many items the path shows at once.</summary>
-		public int ItemSlots { get; set; }
+		public int ItemSlots
+		{
+			get { return this.itemSlots; }
+			set
+			{
+				this.itemSlots = value;
+				this.OnChanged();
+			}
+		}
 
 		internal PointF[] Points
 		{

@@ -49,17 +49,32 @@ namespace Infragistics.Win.UltraWinDataSource
 
 		public object Tag { get; set; }
 
+		/// <summary>Where the row was last found in its collection (its collection checks it before use).</summary>
+		internal int IndexHint = -1;
+
 		/// <summary>A set value, else the value the CellDataRequested handler gives (DBNull when none).</summary>
 		public object this[string columnKey]
 		{
 			get { return this.GetCellValue(this.Band.Columns[columnKey]); }
-			set { this.values[columnKey] = value; }
+			set
+			{
+				UltraDataColumn column = this.ParentCollection == null || this.ParentCollection.Band == null ? null : this.Band.Columns.Find(columnKey);
+				if (column == null || !object.Equals(this.GetCellValue(column), value))
+					Infragistics.Win.UltraWinGrid.UltraGridRow.FilterInputVersion++;
+				this.values[columnKey] = value;
+			}
 		}
 
 		public object this[UltraDataColumn column]
 		{
 			get { return this.GetCellValue(column); }
-			set { this.values[column.Key] = value; }
+			set
+			{
+				// A changed value has the grids' filters read it again.
+				if (this.ParentCollection == null || this.ParentCollection.Band == null || !object.Equals(this.GetCellValue(column), value))
+					Infragistics.Win.UltraWinGrid.UltraGridRow.FilterInputVersion++;
+				this.values[column.Key] = value;
+			}
 		}
 
 		/// <summary>Sets the value of the cell in the column at the given position of the band.</summary>

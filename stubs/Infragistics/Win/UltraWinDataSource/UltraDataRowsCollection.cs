@@ -53,9 +53,10 @@ namespace Infragistics.Win.UltraWinDataSource
 			get { return this.rows[index]; }
 		}
 
-		/// <summary>Values given through CellDataRequested are not kept here, so there is nothing to drop.</summary>
+		/// <summary>Values given through CellDataRequested are not kept here, so there is nothing to drop; the grids' filters read the values again.</summary>
 		public void ResetCachedValues()
 		{
+			Infragistics.Win.UltraWinGrid.UltraGridRow.FilterInputVersion++;
 		}
 
 		/// <summary>Tells the bound lists that the rows changed as a whole (a reset).</summary>
@@ -130,9 +131,15 @@ namespace Infragistics.Win.UltraWinDataSource
 				this.listChanged(this, new ListChangedEventArgs(ListChangedType.Reset, -1));
 		}
 
+		/// <summary>The row's position, from the position it was last found at (all rows are numbered again where that no longer holds).</summary>
 		internal int IndexOf(UltraDataRow row)
 		{
-			return this.rows.IndexOf(row);
+			if (row == null)
+				return -1;
+			if (row.IndexHint < 0 || row.IndexHint >= this.rows.Count || this.rows[row.IndexHint] != row)
+				for (int i = 0; i < this.rows.Count; i++)
+					this.rows[i].IndexHint = i;
+			return row.IndexHint >= 0 && row.IndexHint < this.rows.Count && this.rows[row.IndexHint] == row ? row.IndexHint : -1;
 		}
 
 		public IEnumerator<UltraDataRow> GetEnumerator()
@@ -206,7 +213,7 @@ namespace Infragistics.Win.UltraWinDataSource
 		int IList.Add(object value) { throw new NotSupportedException(); }
 		void IList.Clear() { throw new NotSupportedException(); }
 		bool IList.Contains(object value) { return this.rows.Contains(value as UltraDataRow); }
-		int IList.IndexOf(object value) { return this.rows.IndexOf(value as UltraDataRow); }
+		int IList.IndexOf(object value) { return this.IndexOf(value as UltraDataRow); }
 		void IList.Insert(int index, object value) { throw new NotSupportedException(); }
 		void IList.Remove(object value) { throw new NotSupportedException(); }
 		void IList.RemoveAt(int index) { throw new NotSupportedException(); }

@@ -33,10 +33,13 @@ namespace Infragistics.Win.UltraWinDock
 			get { return this.areas.Find(a => a.Key == key); }
 		}
 
+		/// <summary>Adds the area; added in code after the manager's initialization, it is put on the host at once.</summary>
 		public void Add(DockAreaPane area)
 		{
 			area.Owner = this.owner;
 			this.areas.Add(area);
+			if (this.owner != null)
+				this.owner.OnDockAreaAdded(area);
 		}
 
 		public void AddRange(DockAreaPane[] areas)

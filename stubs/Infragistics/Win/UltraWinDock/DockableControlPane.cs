@@ -88,12 +88,19 @@ namespace Infragistics.Win.UltraWinDock
 			this.Pinned = false;
 		}
 
-		/// <summary>Focuses the pane's control (the dock manager then raises PaneActivate).</summary>
+		/// <summary>Shows the pane (a pane of a tab group becomes its selected tab) and focuses its control (the dock manager then raises PaneActivate).</summary>
 		public void Activate()
 		{
+			UltraDockManager manager = this.Manager;
+			DockableGroupPane group = this.Parent;
+			if (manager != null && group != null && (group.ChildPaneStyle == ChildPaneStyle.TabGroup || group.ChildPaneStyle == ChildPaneStyle.SlidingGroup)
+				&& group.SelectedTabIndex != group.Panes.IndexOf(this) && this.IsShownDocked)
+			{
+				group.SelectedTabIndex = group.Panes.IndexOf(this);
+				manager.PerformLayout();
+			}
 			if (this.Control != null && this.Control.CanFocus)
 				this.Control.Focus();
-			UltraDockManager manager = this.Manager;
 			if (manager != null)
 				manager.OnPaneEntered(this);
 		}

@@ -34,7 +34,20 @@ namespace Infragistics.Win.UltraWinDock
 					area.Invalidate();
 			}
 		}
-		public Size Size { get; set; }
+		private Size size;
+
+		/// <summary>The pane's size; set on a dock area shown on the host, it sizes the area's docking area control.</summary>
+		public Size Size
+		{
+			get { return this.size; }
+			set
+			{
+				this.size = value;
+				UltraDockManager manager = this.Manager;
+				if (manager != null && this is DockAreaPane)
+					manager.OnDockAreaSized((DockAreaPane)this);
+			}
+		}
 
 		public DockablePaneSettings Settings
 		{

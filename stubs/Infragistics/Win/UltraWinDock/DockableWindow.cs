@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): the window of a docked pane, holding the pane's control below a caption (pane text, pin and close buttons); the caption activates, drags (to another dock area) and, double-clicked, floats or docks the pane.
+// Stand-in for the vendor control library (not its code): the window of a docked pane, holding the pane's control below a caption (pane text, menu, pin and close buttons); the caption activates, drags (to another dock area) and, double-clicked, floats or docks the pane.
 using System;
 using System.Collections.Generic;
 using System.Drawing;
@@ -14,11 +14,14 @@ namespace Infragistics.Win.UltraWinDock
 		private PaneCaptionUIElement captionElement;
 		private PaneButtonUIElement closeElement;
 		private PaneButtonUIElement pinElement;
+		private PaneButtonUIElement menuElement;
+		private ContextMenuStrip paneMenu;
 		private DockablePaneBase elementsPane;
 		private UIElement hotElement;
 		private Point dragStart;
 		private bool mouseDownOnCaption;
 		private bool dragging;
+		private Point dropPoint;
 
 		public DockableWindow()
 		{
@@ -59,6 +62,7 @@ namespace Infragistics.Win.UltraWinDock
 				this.captionElement = new PaneCaptionUIElement(this.rootElement, pane);
 				this.closeElement = new PaneButtonUIElement(this.captionElement, pane, PaneButton.Close);
 				this.pinElement = new PaneButtonUIElement(this.captionElement, pane, PaneButton.Pin);
+				this.menuElement = new PaneButtonUIElement(this.captionElement, pane, PaneButton.Menu) { Enabled = true };
 				this.elementsPane = pane;
 			}
 			UltraDockManager manager = this.Owner;
@@ -83,6 +87,13 @@ namespace Infragistics.Win.UltraWinDock
 				this.pinElement.Rect = new Rectangle(right, (CaptionHeight - ButtonSize) / 2, ButtonSize, ButtonSize);
 				this.pinElement.Enabled = allowPin;
 				this.captionElement.ChildElements.Add(this.pinElement);
+				right -= 2;
+			}
+			if (manager.ShowMenuButton == DefaultableBoolean.True)
+			{
+				right -= ButtonSize;
+				this.menuElement.Rect = new Rectangle(right, (CaptionHeight - ButtonSize) / 2, ButtonSize, ButtonSize);
+				this.captionElement.ChildElements.Add(this.menuElement);
 			}
 		}
 
@@ -122,7 +133,13 @@ namespace Infragistics.Win.UltraWinDock
 				using (Pen pen = new Pen(color, 1.5f))
 				{
 					Rectangle r = Rectangle.Inflate(button.Rect, -4, -4);
-					if (button.Button == PaneButton.Close)
+					if (button.Button == PaneButton.Menu)
+					{
+						// A small arrow pointing down.
+						using (SolidBrush arrow = new SolidBrush(color))
+							e.Graphics.FillPolygon(arrow, new[] { new Point(r.Left, r.Top + 2), new Point(r.Right + 1, r.Top + 2), new Point(r.Left + r.Width / 2, r.Bottom - 1) });
+					}
+					else if (button.Button == PaneButton.Close)
 					{
 						e.Graphics.DrawLine(pen, r.Left, r.Top, r.Right, r.Bottom);
 						e.Graphics.DrawLine(pen, r.Left, r.Bottom, r.Right, r.Top);
@@ -158,7 +175,9 @@ namespace Infragistics.Win.UltraWinDock
 			PaneButtonUIElement button = element as PaneButtonUIElement;
 			if (button != null)
 			{
-				if (button.Enabled)
+				if (button.Button == PaneButton.Menu)
+					this.ShowPaneMenu(pane, new Point(button.Rect.Left, button.Rect.Bottom));
+				else if (button.Enabled)
 					this.Owner.PerformPaneButtonClick(pane, button.Button);
 				return;
 			}
@@ -170,9 +189,37 @@ namespace Infragistics.Win.UltraWinDock
 			}
 		}
 
+		/// <summary>The menu button's menu: Floating and Dockable (checked as the pane is, a click floats or docks it), Auto Hide (unpins it) and Hide (closes it), as far as the pane allows.</summary>
+		private void ShowPaneMenu(DockableControlPane pane, Point location)
+		{
+			UltraDockManager manager = this.Owner;
+			ContextMenuStrip menu = this.paneMenu = new ContextMenuStrip();
+			ToolStripMenuItem floating = new ToolStripMenuItem("Floating", null, (s, a) => manager.ToggleDockState(pane)) { Checked = pane.IsFloating, Enabled = !pane.IsFloating };
+			ToolStripMenuItem dockable = new ToolStripMenuItem("Dockable", null, (s, a) => manager.ToggleDockState(pane)) { Checked = !pane.IsFloating, Enabled = pane.IsFloating };
+			ToolStripMenuItem autoHide = new ToolStripMenuItem("Auto Hide", null, (s, a) => manager.PerformPaneButtonClick(pane, PaneButton.Pin)) { Checked = !pane.Pinned, Enabled = pane.Pinned && !pane.IsFloating && manager.AllowsPin(pane) };
+			ToolStripMenuItem hide = new ToolStripMenuItem("Hide", null, (s, a) => manager.PerformPaneButtonClick(pane, PaneButton.Close)) { Enabled = manager.AllowsClose(pane) };
+			menu.Items.AddRange(new ToolStripItem[] { floating, dockable, autoHide, hide });
+			Action drop = () =>
+			{
+				if (this.paneMenu == menu)
+					this.paneMenu = null;
+				menu.Dispose();
+			};
+			// Dropped once the clicked item has done its work.
+			menu.Closed += (s, a) =>
+			{
+				if (this.IsHandleCreated)
+					this.BeginInvoke(drop);
+				else
+					drop();
+			};
+			menu.Show(this, location);
+		}
+
 		protected override void OnMouseMove(MouseEventArgs e)
 		{
 			base.OnMouseMove(e);
+			this.dropPoint = this.PointToScreen(e.Location);
 			this.SetHotElement(this.ElementFromPoint(e.Location));
 			DockableControlPane pane = this.Pane;
 			if (!this.mouseDownOnCaption || this.dragging || pane == null || e.Button != MouseButtons.Left)
@@ -189,7 +236,7 @@ namespace Infragistics.Win.UltraWinDock
 			}
 		}
 
-		/// <summary>Releasing a dragged caption over another dock area moves the pane there.</summary>
+		/// <summary>Releasing a dragged caption over another dock area moves the pane there (the place of the last move: under Mono a captured release outside the window reports a wrong place).</summary>
 		protected override void OnMouseUp(MouseEventArgs e)
 		{
 			base.OnMouseUp(e);
@@ -201,7 +248,7 @@ namespace Infragistics.Win.UltraWinDock
 			this.Cursor = Cursors.Default;
 			DockableControlPane pane = this.Pane;
 			if (pane != null)
-				this.Owner.OnDragDrop(pane, this.PointToScreen(e.Location));
+				this.Owner.OnDragDrop(pane, this.dropPoint);
 		}
 
 		/// <summary>A double click on the caption floats or docks the pane (unless its double click action is None).</summary>

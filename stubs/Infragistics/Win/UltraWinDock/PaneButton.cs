@@ -7,5 +7,6 @@ namespace Infragistics.Win.UltraWinDock
 		Pin,
 		Maximize,
 		Minimize,
+		Menu,
 	}
 }

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a dock manager: its dock areas are the docking area controls of its host; it lays out their dockable windows (split or tabbed as the panes say), pins, closes, floats and moves panes, keeps its settings (raising PropertyChanged) and saves/loads the layout as XML or binary.
+// Stand-in for the vendor control library (not its code): a dock manager: its dock areas are the docking area controls of its host (made for areas added in code); it lays out their dockable windows (split or tabbed as the panes say), pins, closes, floats and moves panes, keeps its settings (raising PropertyChanged) and saves/loads the layout as XML or binary.
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
@@ -176,8 +176,19 @@ namespace Infragistics.Win.UltraWinDock
 
 		public bool CompressUnpinnedTabs { get; set; }
 
-		/// <summary>Kept (the stand-in's captions have no menu button).</summary>
-		public DefaultableBoolean ShowMenuButton { get; set; }
+		/// <summary>True: each pane's caption shows a menu button (Floating, Dockable, Auto Hide, Hide); a change redraws the captions.</summary>
+		public DefaultableBoolean ShowMenuButton
+		{
+			get { return this.showMenuButton; }
+			set
+			{
+				this.showMenuButton = value;
+				this.InvalidateWindows();
+			}
+		}
+
+		private DefaultableBoolean showMenuButton;
+
 		public Infragistics.Win.UltraWinTabs.TabStyle UnpinnedTabStyle { get; set; }
 
 		/// <summary>The control pane that shows the control (null for none).</summary>
@@ -285,6 +296,50 @@ namespace Infragistics.Win.UltraWinDock
 			}
 			foreach (WindowDockingArea area in this.areaControls.Values)
 				area.Owner = this;
+		}
+
+		/// <summary>A dock area added after initialization: a docking area control on its side of the host and a window for each control pane, which takes the pane's control; InitializePane for each, then the layout.</summary>
+		internal void OnDockAreaAdded(DockAreaPane area)
+		{
+			if (this.initializing || this.HostControl == null)
+				return;
+			if (!area.ControlPanes.Any(p => p.DockableWindow != null))
+			{
+				WindowDockingArea control = new WindowDockingArea { Owner = this, Dock = SideOf(area.DockedLocation, null) };
+				foreach (DockableControlPane pane in area.ControlPanes.Where(p => p.Control != null))
+				{
+					DockableWindow window = new DockableWindow { Owner = this };
+					window.Controls.Add(pane.Control);
+					control.Controls.Add(window);
+				}
+				this.SizeAreaControl(control, area.Size);
+				// Innermost of the controls docked to an edge (inside bars and unpinned tab areas), beside what fills the host.
+				Control inner = this.HostControls<Control>().FirstOrDefault(c => c.Dock != DockStyle.None && c.Dock != DockStyle.Fill);
+				int index = inner != null ? this.HostControl.Controls.IndexOf(inner) : -1;
+				this.HostControl.Controls.Add(control);
+				if (index >= 0)
+					this.HostControl.Controls.SetChildIndex(control, index);
+			}
+			this.Attach();
+			foreach (DockableControlPane pane in area.ControlPanes)
+				this.OnInitializePane(pane);
+			this.PerformLayout();
+		}
+
+		/// <summary>A dock area's size set in code sizes its docking area control (its width on the left or right, its height at the top or bottom).</summary>
+		internal void OnDockAreaSized(DockAreaPane area)
+		{
+			WindowDockingArea control = this.GetAreaControl(area);
+			if (control != null && !this.initializing)
+				this.SizeAreaControl(control, area.Size);
+		}
+
+		private void SizeAreaControl(WindowDockingArea control, Size size)
+		{
+			if (control.Dock == DockStyle.Left || control.Dock == DockStyle.Right)
+				control.Width = size.Width > 0 ? size.Width : 200;
+			else if (control.Dock == DockStyle.Top || control.Dock == DockStyle.Bottom)
+				control.Height = size.Height > 0 ? size.Height : 150;
 		}
 
 		private static DockStyle SideOf(DockedLocation location, string key)

@@ -39,6 +39,8 @@ namespace Infragistics.Win.UltraWinEditors
 			Shown.Add(owner, strip);
 			left.Changed += () => Lay(strip);
 			right.Changed += () => Lay(strip);
+			// A new font (touch metrics give a larger one) sizes the buttons anew.
+			owner.FontChanged += (sender, e) => Lay(strip);
 			Lay(strip);
 		}
 
@@ -148,25 +150,28 @@ namespace Infragistics.Win.UltraWinEditors
 		private static int Add(Strip strip, EditorButtonBase button, int offset, bool fromRight)
 		{
 			Control owner = strip.Owner;
+			// Buttons are half as wide again under touch metrics.
+			int buttonWidth = Infragistics.Win.Touch.UltraTouchProvider.Scale(owner, ButtonWidth);
 			SpinEditorButton spin = button as SpinEditorButton;
 			if (spin != null)
 			{
-				Place(strip, button, Make("▲", () => spin.PerformClick(SpinButtonItem.Next)), offset + (fromRight ? ButtonWidth : 0), fromRight);
-				Place(strip, button, Make("▼", () => spin.PerformClick(SpinButtonItem.Previous)), offset + (fromRight ? 0 : ButtonWidth), fromRight);
-				return 2 * ButtonWidth;
+				Place(strip, button, Make("▲", () => spin.PerformClick(SpinButtonItem.Next)), offset + (fromRight ? buttonWidth : 0), fromRight, buttonWidth);
+				Place(strip, button, Make("▼", () => spin.PerformClick(SpinButtonItem.Previous)), offset + (fromRight ? 0 : buttonWidth), fromRight, buttonWidth);
+				return 2 * buttonWidth;
 			}
 			StateEditorButton state = button as StateEditorButton;
 			EditorButton push = button as EditorButton;
 			if (state == null && push == null)
 				return 0;
-			Button control = Make(state != null ? Check(state) : (push.Key ?? string.Empty), null);
+			// A drop-down button with no key of its own shows the drop-down arrow.
+			Button control = Make(state != null ? Check(state) : !string.IsNullOrEmpty(push.Key) ? push.Key : push is DropDownEditorButton ? "▼" : string.Empty, null);
 			control.Click += (sender, e) =>
 			{
 				push.PerformClick();
 				if (state != null)
 					control.Text = Check(state);
 			};
-			int width = push != null && push.Width > 0 ? push.Width : System.Math.Max(ButtonWidth, System.Math.Min(owner.ClientSize.Width / 5, TextRenderer.MeasureText(control.Text, control.Font).Width + 2));
+			int width = push != null && push.Width > 0 ? push.Width : System.Math.Max(buttonWidth, System.Math.Min(owner.ClientSize.Width / 5, TextRenderer.MeasureText(control.Text, control.Font).Width + 2));
 			Place(strip, button, control, offset, fromRight, width);
 			return width;
 		}
@@ -212,12 +217,12 @@ namespace Infragistics.Win.UltraWinEditors
 		}
 
 		/// <summary>Puts the control in the owner, its full height, anchored to the edge it is counted from.</summary>
-		private static void Place(Strip strip, EditorButtonBase button, Button control, int offset, bool fromRight, int width = ButtonWidth)
+		private static void Place(Strip strip, EditorButtonBase button, Button control, int offset, bool fromRight, int width)
 		{
 			Control owner = strip.Owner;
 			int x = fromRight ? owner.ClientSize.Width - strip.RightReserve - offset - width : offset;
 			control.Bounds = new Rectangle(x, 0, width, owner.ClientSize.Height);
-			control.Anchor = AnchorStyles.Top | (fromRight ? AnchorStyles.Right : AnchorStyles.Left);
+			control.Anchor = AnchorStyles.Top | AnchorStyles.Bottom | (fromRight ? AnchorStyles.Right : AnchorStyles.Left);
 			owner.Controls.Add(control);
 			strip.Controls.Add(control);
 			control.BringToFront();

@@ -9,9 +9,10 @@ namespace Infragistics.Win.UltraWinEditors
 		Last,
 		NextPage,
 		PreviousPage,
-		SpinUp,
-		SpinDown,
-		Next,
-		Previous
+		// The up arrow steps to the next item and the down arrow to the previous one, whichever name the caller uses.
+		SpinUp = NextItem,
+		SpinDown = PreviousItem,
+		Next = NextItem,
+		Previous = PreviousItem
 	}
 }

@@ -34,15 +34,17 @@ namespace Infragistics.Win.UltraWinEditors
 					c.Dispose();
 					break;
 				}
+			// The buttons are half as wide again under touch metrics.
+			int width = Infragistics.Win.Touch.UltraTouchProvider.Scale(owner, 16);
 			if (shown && (onLeft || rightReserve == 0))
-				owner.Controls.Add(new SpinButtonsStrip(spin, settings) { Dock = onLeft ? DockStyle.Left : DockStyle.Right });
+				owner.Controls.Add(new SpinButtonsStrip(spin, settings) { Dock = onLeft ? DockStyle.Left : DockStyle.Right, Width = width });
 			else if (shown)
 				owner.Controls.Add(new SpinButtonsStrip(spin, settings)
 				{
-					Bounds = new System.Drawing.Rectangle(owner.ClientSize.Width - rightReserve - 16, 0, 16, owner.ClientSize.Height),
+					Bounds = new System.Drawing.Rectangle(owner.ClientSize.Width - rightReserve - width, 0, width, owner.ClientSize.Height),
 					Anchor = AnchorStyles.Top | AnchorStyles.Bottom | AnchorStyles.Right
 				});
-			KeepTextRightOf(owner, shown && onLeft ? 16 : 0);
+			KeepTextRightOf(owner, shown && onLeft ? width : 0);
 		}
 
 		private const System.Reflection.BindingFlags Inner = System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic;

@@ -3,9 +3,25 @@ namespace Infragistics.Win.UltraWinEditors
 {
     public class TrackBarTickmarkSettings
     {
+        private double frequency;
+        private DefaultableBoolean visible;
+
+        /// <summary>Raised when the frequency or visibility changes, so the track bar shows its tick marks anew.</summary>
+        internal event System.Action Changed;
+
         /// <summary>The distance between tick marks, in track bar values.</summary>
-        public double Frequency { get; set; }
-        public DefaultableBoolean Visible { get; set; }
+        public double Frequency
+        {
+            get { return this.frequency; }
+            set { this.frequency = value; this.Changed?.Invoke(); }
+        }
+
+        public DefaultableBoolean Visible
+        {
+            get { return this.visible; }
+            set { this.visible = value; this.Changed?.Invoke(); }
+        }
+
         /// <summary>The tick marks' distance from the track.</summary>
         public int TrackOffset { get; set; }
     }

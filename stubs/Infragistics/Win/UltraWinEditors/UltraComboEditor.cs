@@ -50,6 +50,20 @@ namespace Infragistics.Win.UltraWinEditors
 		protected override void OnKeyPress(KeyPressEventArgs e)
 		{
 			base.OnKeyPress(e);
+			// A drop-down list takes no typed text: a character selects the next item that starts with it.
+			if (!e.Handled && this.DropDownStyle == DropDownStyle.DropDownList)
+			{
+				e.Handled = true;
+				for (int i = 1; i <= this.items.Count && !char.IsControl(e.KeyChar); i++)
+				{
+					int index = (this.selectedIndex + i) % this.items.Count;
+					if ((this.items[index].DisplayText ?? string.Empty).StartsWith(e.KeyChar.ToString(), StringComparison.CurrentCultureIgnoreCase))
+					{
+						this.Select(index);
+						break;
+					}
+				}
+			}
 			if (!e.Handled && this.autoSuggest.KeyPress(e.KeyChar, base.Text, base.SelectionStart, base.SelectionLength))
 				e.Handled = true;
 		}
@@ -152,7 +166,7 @@ namespace Infragistics.Win.UltraWinEditors
 				foreach (ValueListItem item in this.items)
 					inList |= string.Equals(item.DisplayText, this.Text, StringComparison.CurrentCultureIgnoreCase);
 				if (!inList)
-					this.ItemNotInList(this, new ValidationErrorEventArgs { Control = this, InvalidText = this.Text, LastValidValue = this.Value });
+					this.ItemNotInList(this, new ValidationErrorEventArgs { Control = this, InvalidText = this.Text, LastValidValue = this.lastItemValue });
 			}
 			base.OnValidating(e);
 		}
@@ -312,17 +326,21 @@ namespace Infragistics.Win.UltraWinEditors
 			set { this.Select(this.items.IndexOf(value)); }
 		}
 
-		/// <summary>The data value of the selected item (null when none is selected).</summary>
+		/// <summary>The data value of the selected item (typed text that no item shows is its own value; null when empty).</summary>
 		public object Value
 		{
-			get { return this.SelectedItem == null ? null : this.SelectedItem.DataValue; }
+			get { return this.SelectedItem != null ? this.SelectedItem.DataValue : base.Text.Length > 0 && !this.ShowsCheckBoxes ? base.Text : null; }
 			set
 			{
 				int index = -1;
 				for (int i = 0; i < this.items.Count && index < 0; i++)
 					if (object.Equals(this.items[i].DataValue, value))
 						index = i;
-				this.Select(index);
+				// A value no item holds shows as its text, as typed text does.
+				if (index < 0 && value != null && !(value is DBNull) && !this.ShowsCheckBoxes)
+					base.Text = value.ToString();
+				else
+					this.Select(index);
 			}
 		}
 
@@ -410,10 +428,42 @@ namespace Infragistics.Win.UltraWinEditors
 			if (index == this.selectedIndex && base.Text == (index < 0 ? string.Empty : this.items[index].DisplayText))
 				return;
 			this.selectedIndex = index;
+			this.lastItemValue = index < 0 ? null : this.items[index].DataValue;
+			this.syncing = true;
 			base.Text = index < 0 ? string.Empty : this.items[index].DisplayText;
+			this.syncing = false;
+			this.OnValueChanged();
+		}
+
+		/// <summary>Typed text selects the item showing it (none where no item does) and is the new value.</summary>
+		protected override void OnTextChanged(EventArgs e)
+		{
+			base.OnTextChanged(e);
+			if (this.syncing || this.ShowsCheckBoxes || base.Text == this.shownText)
+				return;
+			int index = -1;
+			for (int i = 0; i < this.items.Count && index < 0; i++)
+				if (string.Equals(this.items[i].DisplayText, base.Text, StringComparison.CurrentCultureIgnoreCase))
+					index = i;
+			bool selectionChanged = index != this.selectedIndex;
+			this.selectedIndex = index;
+			if (index >= 0)
+				this.lastItemValue = this.items[index].DataValue;
+			this.OnValueChanged(selectionChanged);
+		}
+
+		/// <summary>The value of the item last selected (typed text that no item shows leaves it).</summary>
+		private object lastItemValue;
+
+		/// <summary>The text when the value last changed.</summary>
+		private string shownText = string.Empty;
+
+		private void OnValueChanged(bool selectionChanged = true)
+		{
+			this.shownText = base.Text;
 			if (this.ValueChanged != null)
 				this.ValueChanged(this, EventArgs.Empty);
-			if (this.SelectionChanged != null)
+			if (this.SelectionChanged != null && selectionChanged)
 				this.SelectionChanged(this, EventArgs.Empty);
 		}
 
@@ -458,7 +508,7 @@ namespace Infragistics.Win.UltraWinEditors
 				e.Handled = true;
 				return;
 			}
-			if (this.autoSuggest.KeyDown(e.KeyCode))
+			if (this.autoSuggest.KeyDown(e.KeyCode) || (e.KeyCode == Keys.Delete && this.DropDownStyle == DropDownStyle.DropDownList))
 			{
 				e.Handled = true;
 				return;
@@ -471,8 +521,8 @@ namespace Infragistics.Win.UltraWinEditors
 				e.Handled = true;
 				return;
 			}
-			// While typing completes, refilling the list (which selects the list's item) would move the caret.
-			if (!this.autoSuggest.Active || e.KeyCode == Keys.F4 || e.Alt)
+			// Only a key that opens the list refills it: refilling selects the list's item, which would replace the typed text.
+			if (e.KeyCode == Keys.F4 || e.Alt)
 				this.SyncList();
 			base.OnKeyDown(e);
 		}

@@ -117,8 +117,8 @@ namespace Infragistics.Win.UltraWinEditors
 		}
 
 		public Infragistics.Win.UltraWinMaskedEdit.MaskMode MaskDisplayMode { get; set; }
-		private ButtonDisplayStyle spinButtonDisplayStyle;
-		private ButtonAlignment spinButtonAlignment;
+		private ButtonDisplayStyle spinButtonDisplayStyle = ButtonDisplayStyle.Never;
+		private ButtonAlignment spinButtonAlignment = ButtonAlignment.Right;
 
 		/// <summary>Whether spin buttons show (on the right before the drop-down arrow, or at the left edge).</summary>
 		public ButtonDisplayStyle SpinButtonDisplayStyle

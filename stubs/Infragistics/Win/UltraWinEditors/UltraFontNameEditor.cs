@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a combo editor listing the installed font names.
+// Stand-in for the vendor control library (not its code): a combo editor listing the installed font names (drawn in their own fonts while its editor asks).
 using System.Drawing;
 
 namespace Infragistics.Win.UltraWinEditors
@@ -9,6 +9,36 @@ namespace Infragistics.Win.UltraWinEditors
 		{
 			foreach (FontFamily family in FontFamily.Families)
 				this.Items.Add(family.Name, family.Name);
+			this.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed;
+		}
+
+		private readonly System.Collections.Generic.Dictionary<string, Font> fonts = new System.Collections.Generic.Dictionary<string, Font>();
+
+		/// <summary>The list draws each font name, in its own font while the editor's ShowFontNamesInFont is on.</summary>
+		protected override void OnDrawItem(System.Windows.Forms.DrawItemEventArgs e)
+		{
+			base.OnDrawItem(e);
+			if (e.Index < 0 || e.Index >= ((System.Windows.Forms.ComboBox)this).Items.Count)
+				return;
+			string name = System.Convert.ToString(((System.Windows.Forms.ComboBox)this).Items[e.Index]);
+			Font font = this.fontNameEditor != null && this.fontNameEditor.ShowFontNamesInFont ? this.FontOf(name) : this.Font;
+			e.DrawBackground();
+			System.Windows.Forms.TextRenderer.DrawText(e.Graphics, name, font, e.Bounds, (e.State & System.Windows.Forms.DrawItemState.Selected) != 0 ? SystemColors.HighlightText : this.ForeColor,
+				System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.NoPrefix | System.Windows.Forms.TextFormatFlags.EndEllipsis);
+			e.DrawFocusRectangle();
+		}
+
+		/// <summary>The font of the name at the control's size, in the first style its family has.</summary>
+		private Font FontOf(string name)
+		{
+			Font font;
+			if (!this.fonts.TryGetValue(name, out font))
+			{
+				FontFamily family = new FontFamily(name);
+				FontStyle style = System.Array.Find(new[] { FontStyle.Regular, FontStyle.Bold, FontStyle.Italic, FontStyle.Bold | FontStyle.Italic }, family.IsStyleAvailable);
+				this.fonts[name] = font = new Font(family, this.Font.Size, style);
+			}
+			return font;
 		}
 
 		private FontNameEditor fontNameEditor;

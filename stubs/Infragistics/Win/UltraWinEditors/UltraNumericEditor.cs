@@ -76,6 +76,13 @@ namespace Infragistics.Win.UltraWinEditors
 
 		private const int AcceleratedSteps = 5;
 
+		/// <summary>Typed text becomes the value when the editor is left (Mono's up-down does not always take it then).</summary>
+		protected override void OnLeave(EventArgs e)
+		{
+			this.ValidateEditText();
+			base.OnLeave(e);
+		}
+
 		/// <summary>A spin step up: past MaxValue it wraps to MinValue with SpinWrap, else stops at MaxValue.</summary>
 		public override void UpButton()
 		{
@@ -89,6 +96,20 @@ namespace Infragistics.Win.UltraWinEditors
 			decimal next = base.Value - this.Increment * this.SpinSteps();
 			base.Value = next >= this.minValue ? next : this.SpinWrap ? this.maxValue : this.minValue;
 		}
+
+		/// <summary>A typed number below MinValue or above MaxValue is refused: the editor keeps its value and shows it again.</summary>
+		protected override void ValidateEditText()
+		{
+			decimal typed;
+			if (decimal.TryParse(this.Text, System.Globalization.NumberStyles.Number, System.Globalization.CultureInfo.CurrentCulture, out typed) && (typed < this.minValue || typed > this.maxValue))
+			{
+				this.UserEdit = false;
+				this.UpdateEditText();
+				return;
+			}
+			base.ValidateEditText();
+		}
+
 		public string MaskInput { get; set; }
 		public Infragistics.Win.UltraWinMaskedEdit.MaskMode MaskDisplayMode { get; set; }
 		public char PromptChar { get; set; }

@@ -56,7 +56,19 @@ namespace Infragistics.Win.UltraWinEditors
 				this.ScrollBars = value;
 			}
 		}
-		public Infragistics.Win.UltraWinSpellChecker.UltraSpellChecker SpellChecker { get; set; }
+		private Infragistics.Win.UltraWinSpellChecker.UltraSpellChecker spellChecker;
+
+		/// <summary>The spell checker that checks the editor's text (as you type in its AsYouType mode).</summary>
+		public Infragistics.Win.UltraWinSpellChecker.UltraSpellChecker SpellChecker
+		{
+			get { return this.spellChecker; }
+			set
+			{
+				this.spellChecker = value;
+				if (value != null && value.GetSpellCheckerSettings(this) == null)
+					value.SetSpellCheckerSettings(this, new Infragistics.Win.UltraWinSpellChecker.SpellCheckerSettings(true));
+			}
+		}
 
 		private EditorWithText editor;
 

@@ -3,7 +3,7 @@ using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinEditors
 {
-    public class UltraTrackBar : TrackBar
+    public partial class UltraTrackBar : TrackBar
     {
         /// <summary>The space around the track (a size, not a WinForms Padding).</summary>
         public new System.Drawing.Size Padding { get; set; }
@@ -33,6 +33,34 @@ namespace Infragistics.Win.UltraWinEditors
         public UIElementButtonStyle ButtonStyle { get; set; }
         public TrackBarTickmarkSettings TickmarkSettingsMajor { get; } = new TrackBarTickmarkSettings();
         public TrackBarTickmarkSettings TickmarkSettingsMinor { get; } = new TrackBarTickmarkSettings();
+
+        public UltraTrackBar()
+        {
+            this.TickmarkSettingsMajor.Changed += this.ShowTickmarks;
+            this.TickmarkSettingsMinor.Changed += this.ShowTickmarks;
+            // The size is the designer's (the WinForms track bar would make a horizontal one 45 high).
+            this.AutoSize = false;
+            this.SetStyle(ControlStyles.OptimizedDoubleBuffer | ControlStyles.ResizeRedraw, true);
+            // The WinForms track bar repaints only its own thumb's place on a new value.
+            this.ValueChanged += (sender, e) => this.Invalidate();
+        }
+
+        /// <summary>
+        /// The WinForms tick style and frequency follow the tick mark settings (none when both kinds are
+        /// hidden, else the smallest frequency set among the shown kinds), which repaints the changed marks.
+        /// </summary>
+        private void ShowTickmarks()
+        {
+            TrackBarTickmarkSettings[] shown = System.Array.FindAll(new[] { this.TickmarkSettingsMajor, this.TickmarkSettingsMinor },
+                s => s.Visible != DefaultableBoolean.False);
+            this.TickStyle = shown.Length == 0 ? TickStyle.None : TickStyle.BottomRight;
+            double frequency = 0;
+            foreach (TrackBarTickmarkSettings s in shown)
+                if (s.Frequency > 0 && (frequency == 0 || s.Frequency < frequency))
+                    frequency = s.Frequency;
+            if (frequency > 0)
+                this.TickFrequency = (int)System.Math.Max(1, System.Math.Round(frequency));
+        }
         public TrackBarMidpointSettings MidpointSettings { get; } = new TrackBarMidpointSettings();
 
         public TrackBarButtonSettings ButtonSettings { get; } = new TrackBarButtonSettings();
@@ -55,17 +83,24 @@ namespace Infragistics.Win.UltraWinEditors
             base.OnKeyDown(e);
         }
 
+        // The mouse works on the control's own drawing (UltraTrackBar.Drawing.cs), so the WinForms
+        // track bar's mouse handling (hooked to the Mouse events) is not reached.
         protected override void OnMouseDown(MouseEventArgs e)
         {
             this.valueBeforeScroll = this.Value;
             this.mouseDown = true;
-            base.OnMouseDown(e);
+            this.Press(e);
+        }
+
+        protected override void OnMouseMove(MouseEventArgs e)
+        {
+            this.Drag(e);
         }
 
         protected override void OnMouseUp(MouseEventArgs e)
         {
             this.mouseDown = false;
-            base.OnMouseUp(e);
+            this.Release();
         }
 
         /// <summary>

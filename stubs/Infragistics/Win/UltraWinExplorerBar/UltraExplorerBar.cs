@@ -8,7 +8,11 @@ namespace Infragistics.Win.UltraWinExplorerBar
 {
 	public class UltraExplorerBar : Control, ISupportInitialize
 	{
-		private const int HeaderHeight = 24;
+		/// <summary>The height of a group's header (half as high again under touch metrics).</summary>
+		private int HeaderHeight
+		{
+			get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 24); }
+		}
 		private readonly UltraExplorerBarGroupsCollection groups;
 		private UltraExplorerBarGroup selectedGroup;
 
@@ -188,7 +192,19 @@ namespace Infragistics.Win.UltraWinExplorerBar
 
 		public ImageList ImageListLarge { get; set; }
 		public Size ImageSizeLarge { get; set; }
-		public UltraExplorerBarStyle Style { get; set; }
+		private UltraExplorerBarStyle style;
+
+		/// <summary>How the groups are arranged (see GetHeaderBounds); a change lays the bar out again.</summary>
+		public UltraExplorerBarStyle Style
+		{
+			get { return this.style; }
+			set
+			{
+				this.style = value;
+				this.PerformLayout();
+				this.Invalidate();
+			}
+		}
 		public UltraExplorerBarViewStyle ViewStyle { get; set; }
 		public Appearance Appearance { get; set; } = new Appearance();
 		public UIElementBorderStyle BorderStyle { get; set; }
@@ -199,8 +215,14 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public DefaultableBoolean AcceptsFocus { get; set; }
 		public bool ShowDefaultContextMenu { get; set; } = true;
 
-		/// <summary>The item last activated (set by code or a click).</summary>
-		public UltraExplorerBarItem ActiveItem { get; set; }
+		private UltraExplorerBarItem activeItem;
+
+		/// <summary>The item last activated (set by code or a click); while the bar has focus it shows a focus rectangle.</summary>
+		public UltraExplorerBarItem ActiveItem
+		{
+			get { return this.activeItem; }
+			set { this.activeItem = value; this.Invalidate(); }
+		}
 
 		private UltraExplorerBarItem checkedItem;
 
@@ -302,17 +324,50 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			this.Invalidate();
 		}
 
+		/// <summary>
+		/// The group's header. In the Listbar style the headers down to the selected group's stand at the top and the others at
+		/// the bottom, its items or container between them; in the Toolbox styles the headers stand one after another from the
+		/// top, the selected group's items or container (as high as they need) right below its header; otherwise all headers
+		/// stand in a strip at the bottom.
+		/// </summary>
 		private Rectangle GetHeaderBounds(int index)
 		{
+			int selected = this.groups.IndexOf(this.SelectedGroup);
 			int top = this.ClientSize.Height - (this.groups.Count - index) * HeaderHeight;
+			if (this.IsStacked && index <= selected)
+				top = index * HeaderHeight;
+			else if (this.IsStacked && this.style != UltraExplorerBarStyle.Listbar)
+				top = this.ContentBounds.Bottom + (index - selected - 1) * HeaderHeight;
 			return new Rectangle(0, top, this.ClientSize.Width, HeaderHeight);
+		}
+
+		/// <summary>Whether the style stacks the headers from the top (Listbar and the Toolbox styles).</summary>
+		private bool IsStacked
+		{
+			get { return this.style == UltraExplorerBarStyle.Listbar || this.style == UltraExplorerBarStyle.Toolbox || this.style == UltraExplorerBarStyle.VisualStudio2005Toolbox; }
+		}
+
+		/// <summary>Where the selected group's items or container show (see GetHeaderBounds).</summary>
+		private Rectangle ContentBounds
+		{
+			get
+			{
+				int count = this.groups.Count, selected = this.groups.IndexOf(this.SelectedGroup);
+				int fill = Math.Max(0, this.ClientSize.Height - count * HeaderHeight);
+				if (!this.IsStacked || selected < 0)
+					return new Rectangle(0, 0, this.ClientSize.Width, fill);
+				UltraExplorerBarGroup group = this.groups[selected];
+				int height = this.style == UltraExplorerBarStyle.Listbar ? fill
+					: group.HasContainer ? Math.Min(fill, group.Settings.ContainerHeight > 0 ? group.Settings.ContainerHeight : fill * 2 / 3) : Math.Min(fill, group.Items.Count * ItemHeight + 8);
+				return new Rectangle(0, (selected + 1) * HeaderHeight, this.ClientSize.Width, height);
+			}
 		}
 
 		protected override void OnLayout(LayoutEventArgs levent)
 		{
 			base.OnLayout(levent);
 			UltraExplorerBarGroup selected = this.SelectedGroup;
-			Rectangle area = new Rectangle(0, 0, this.ClientSize.Width, Math.Max(0, this.ClientSize.Height - this.groups.Count * HeaderHeight));
+			Rectangle area = this.ContentBounds;
 			foreach (Control control in this.Controls)
 			{
 				UltraExplorerBarContainerControl container = control as UltraExplorerBarContainerControl;
@@ -341,20 +396,54 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			{
 				for (int i = 0; i < selected.Items.Count; i++)
 					TextRenderer.DrawText(e.Graphics, selected.Items[i].Text ?? selected.Items[i].Key, this.Font, this.GetItemBounds(i), this.ForeColor, TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
+				// The active item shows a focus rectangle while the bar has focus, unless the draw filter takes over the focus phase.
+				int active = this.activeItem == null ? -1 : selected.Items.IndexOf(this.activeItem);
+				if (this.Focused && active >= 0)
+				{
+					Rectangle focus = this.GetItemBounds(active);
+					UIElementDrawParams drawParams = new UIElementDrawParams { Graphics = e.Graphics, Element = this.UIElement, ElementDrawingRect = focus, DrawPhase = DrawPhase.BeforeDrawFocus };
+					if (this.DrawFilter == null || (this.DrawFilter.GetPhasesToFilter(ref drawParams) & DrawPhase.BeforeDrawFocus) == 0 || !this.DrawFilter.DrawElement(DrawPhase.BeforeDrawFocus, ref drawParams))
+						ControlPaint.DrawFocusRectangle(e.Graphics, Rectangle.Inflate(focus, -2, -2));
+				}
 			}
+			// The navigation pane's quick customize button, while its element is there (a creation filter may remove it).
+			UltraExplorerBarUIElement main = this.UIElement;
+			main.VerifyChildElements(true);
+			UIElement button = main.GetDescendant(typeof(NavigationOverflowQuickCustomizeButtonUIElement));
+			if (button != null)
+				ControlPaint.DrawComboButton(e.Graphics, button.Rect, ButtonState.Normal);
 		}
 
-		private const int ItemHeight = 22;
+		protected override void OnGotFocus(EventArgs e)
+		{
+			base.OnGotFocus(e);
+			this.Invalidate();
+		}
+
+		protected override void OnLostFocus(EventArgs e)
+		{
+			base.OnLostFocus(e);
+			this.Invalidate();
+		}
+
+		/// <summary>The height of an item's line (half as high again under touch metrics).</summary>
+		private int ItemHeight
+		{
+			get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 22); }
+		}
 
 		/// <summary>The line of the selected group's item (a group without a container lists its items from the top).</summary>
 		private Rectangle GetItemBounds(int index)
 		{
-			return new Rectangle(8, index * ItemHeight + 4, Math.Max(0, this.ClientSize.Width - 8), ItemHeight);
+			return new Rectangle(8, this.ContentBounds.Y + index * ItemHeight + 4, Math.Max(0, this.ClientSize.Width - 8), ItemHeight);
 		}
 
 		protected override void OnMouseDown(MouseEventArgs e)
 		{
 			base.OnMouseDown(e);
+			// A bar that accepts focus takes it on a click.
+			if (this.AcceptsFocus == DefaultableBoolean.True && this.CanFocus)
+				this.Focus();
 			for (int i = 0; i < this.groups.Count; i++)
 			{
 				if (this.GetHeaderBounds(i).Contains(e.Location))

@@ -6,6 +6,12 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public string Key { get; set; }
 		public string Text { get; set; }
 
+		/// <summary>The item's text (its key while it has none), as a message naming the item shows it.</summary>
+		public override string ToString()
+		{
+			return this.Text ?? this.Key ?? string.Empty;
+		}
+
 		/// <summary>The group whose items hold this item.</summary>
 		internal UltraExplorerBarGroup Group { get; set; }
 

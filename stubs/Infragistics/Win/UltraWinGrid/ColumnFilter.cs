@@ -8,7 +8,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public ColumnFilter(UltraGridColumn column, FilterLogicalOperator logicalOperator)
 		{
 			this.Column = column;
-			this.LogicalOperator = logicalOperator;
+			// A new filter has no conditions yet, so no row's filter result changes.
+			this.logicalOperator = logicalOperator;
 			this.FilterConditions.Column = column;
 		}
 
@@ -30,7 +31,13 @@ namespace Infragistics.Win.UltraWinGrid
 		internal string PendingOperandText { get; set; }
 
 		public UltraGridColumn Column { get; private set; }
-		public FilterLogicalOperator LogicalOperator { get; set; }
+		public FilterLogicalOperator LogicalOperator
+		{
+			get { return this.logicalOperator; }
+			set { this.logicalOperator = value; UltraGridRow.FilterInputVersion++; }
+		}
+
+		private FilterLogicalOperator logicalOperator;
 		public FilterConditionsCollection FilterConditions { get; } = new FilterConditionsCollection();
 	}
 }

@@ -44,7 +44,13 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		/// <summary>How the filters of different columns combine.</summary>
-		public FilterLogicalOperator LogicalOperator { get; set; }
+		public FilterLogicalOperator LogicalOperator
+		{
+			get { return this.logicalOperator; }
+			set { this.logicalOperator = value; UltraGridRow.FilterInputVersion++; }
+		}
+
+		private FilterLogicalOperator logicalOperator;
 
 		/// <summary>Whether the row passes the column filters that have conditions (all of them for And, one for Or).</summary>
 		internal bool MeetsCriteria(UltraGridRow row)

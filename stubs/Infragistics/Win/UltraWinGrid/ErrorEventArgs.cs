@@ -25,7 +25,7 @@ namespace Infragistics.Win.UltraWinGrid
 			this.MultiCellOperationErrorInfo = multiCellOperationErrorInfo;
 		}
 
-		public ErrorType ErrorType { get; private set; }
+		public ErrorType ErrorType { get; internal set; }
 		public MultiCellOperationErrorInfo MultiCellOperationErrorInfo { get; private set; }
 	}
 }

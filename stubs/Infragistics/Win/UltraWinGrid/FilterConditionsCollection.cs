@@ -23,5 +23,11 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			get { return (FilterCondition)this.List[index]; }
 		}
+
+		// A change of the conditions has the rows evaluate their filters again.
+		protected override void OnInsertComplete(int index, object value) { UltraGridRow.FilterInputVersion++; }
+		protected override void OnRemoveComplete(int index, object value) { UltraGridRow.FilterInputVersion++; }
+		protected override void OnSetComplete(int index, object oldValue, object newValue) { UltraGridRow.FilterInputVersion++; }
+		protected override void OnClearComplete() { UltraGridRow.FilterInputVersion++; }
 	}
 }

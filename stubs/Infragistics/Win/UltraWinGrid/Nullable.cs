@@ -3,6 +3,8 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public enum Nullable
 	{
+		/// <summary>The default: an emptied cell of a data table's field holds DBNull, other cells an empty text or no value.</summary>
+		Automatic,
 		Disallow,
 		EmptyString
 	}

@@ -231,10 +231,14 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			this.rows.Clear();
 			this.templateAddRow = null;
+			this.AddRow = null;
 			this.sortedItems = null;
 			this.GroupByRowList = null;
 			this.groupKey = null;
 		}
+
+		/// <summary>The row a first edit in the template add row added, shown in the add row's place until it is updated.</summary>
+		internal UltraGridRow AddRow { get; set; }
 
 		/// <summary>The next use of TemplateAddRow makes a new empty add row.</summary>
 		internal void ResetTemplateAddRow()

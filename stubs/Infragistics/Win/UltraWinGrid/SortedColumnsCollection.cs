@@ -86,11 +86,24 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Drops every sorted column; they lose their sort indicators.</summary>
 		public void Clear()
 		{
-			foreach (UltraGridColumn column in this.columns)
-				column.SortIndicator = SortIndicator.None;
-			foreach (UltraGridColumn column in this.columns)
-				column.IsGroupByColumn = false;
+			List<UltraGridColumn> all = this.columns.ToList();
 			this.columns.Clear();
+			foreach (UltraGridColumn column in all)
+				column.SortIndicator = SortIndicator.None;
+			foreach (UltraGridColumn column in all)
+				column.IsGroupByColumn = false;
+			this.Version++;
+			this.InvalidateGrid();
+		}
+
+		/// <summary>Follows a column's new sort indicator: a sorting one adds the column (last), None takes it out; the rows sort again.</summary>
+		internal void Follow(UltraGridColumn column)
+		{
+			bool sorting = column.SortIndicator == SortIndicator.Ascending || column.SortIndicator == SortIndicator.Descending;
+			if (sorting && !this.columns.Contains(column))
+				this.columns.Add(column);
+			else if (!sorting && !this.columns.Remove(column))
+				return;
 			this.Version++;
 			this.InvalidateGrid();
 		}

@@ -219,12 +219,14 @@ namespace Infragistics.Win.UltraWinGrid
 		protected override void OnKeyPress(System.Windows.Forms.KeyPressEventArgs e)
 		{
 			base.OnKeyPress(e);
-			if (!e.Handled && this.autoSuggest.KeyPress(e.KeyChar, this.Text, Math.Min(this.typedLength, (this.Text ?? string.Empty).Length), int.MaxValue))
+			// A selected text (Ctrl+A, Shift+Home) is replaced by the typed character.
+			bool all = this.allSelected;
+			if (!e.Handled && this.autoSuggest.KeyPress(e.KeyChar, this.Text, all ? 0 : Math.Min(this.typedLength, (this.Text ?? string.Empty).Length), int.MaxValue))
 				e.Handled = true;
 			else if (!e.Handled && this.Editable && (e.KeyChar == '\b' || !char.IsControl(e.KeyChar)))
 			{
 				// Where nothing completes, an editable combo takes the typed character at the end (backspace removes the last one).
-				string text = this.Text ?? string.Empty;
+				string text = all ? string.Empty : this.Text ?? string.Empty;
 				text = e.KeyChar != '\b' ? text + e.KeyChar : text.Length > 0 ? text.Substring(0, text.Length - 1) : text;
 				this.typedLength = text.Length;
 				this.Text = text;
@@ -238,8 +240,18 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.DropDownStyle != UltraComboStyle.DropDownList; }
 		}
 
+		/// <summary>Whether the whole text is selected (Ctrl+A or Shift+Home; the caret is at the text's end).</summary>
+		private bool allSelected;
+
 		protected override void OnKeyDown(System.Windows.Forms.KeyEventArgs e)
 		{
+			if (this.Editable && ((e.Control && e.KeyCode == System.Windows.Forms.Keys.A) || (e.Shift && e.KeyCode == System.Windows.Forms.Keys.Home)))
+			{
+				this.allSelected = (this.Text ?? string.Empty).Length > 0;
+				this.Invalidate();
+				e.Handled = true;
+				return;
+			}
 			// While the row list is down, the up and down keys select the row above or below.
 			if (this.rowList != null && this.rowList.Visible && (e.KeyCode == System.Windows.Forms.Keys.Up || e.KeyCode == System.Windows.Forms.Keys.Down) && this.rowList.Items.Count > 0)
 			{
@@ -281,27 +293,31 @@ namespace Infragistics.Win.UltraWinGrid
 		protected override void OnPaint(System.Windows.Forms.PaintEventArgs e)
 		{
 			base.OnPaint(e);
+			// The drop-down button is wider under touch metrics.
+			int button = Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 17);
 			System.Drawing.Rectangle box = new System.Drawing.Rectangle(0, 0, this.Width - 1, this.Height - 1);
 			e.Graphics.FillRectangle(System.Drawing.SystemBrushes.Window, box);
 			e.Graphics.DrawRectangle(System.Drawing.SystemPens.ControlDark, box);
-			System.Windows.Forms.TextRenderer.DrawText(e.Graphics, this.Text, this.Font, new System.Drawing.Rectangle(2, 0, this.Width - 20, this.Height), this.ForeColor, System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.Left | System.Windows.Forms.TextFormatFlags.NoPadding);
+			System.Windows.Forms.TextRenderer.DrawText(e.Graphics, this.Text, this.Font, new System.Drawing.Rectangle(2, 0, this.Width - button - 3, this.Height), this.ForeColor, System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.Left | System.Windows.Forms.TextFormatFlags.NoPadding);
 			string text = this.Text ?? string.Empty;
-			if (this.Focused && this.typedLength < text.Length)
+			int from = this.allSelected ? 0 : this.typedLength;
+			if (this.Focused && from < text.Length)
 			{
-				// The appended part of a completed text shows selected.
+				// The appended part of a completed text (or the whole selected text) shows selected.
 				System.Windows.Forms.TextFormatFlags flags = System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.Left | System.Windows.Forms.TextFormatFlags.NoPadding;
-				int x = 2 + System.Windows.Forms.TextRenderer.MeasureText(e.Graphics, text.Substring(0, this.typedLength), this.Font, this.Size, flags).Width;
-				System.Drawing.Rectangle selected = new System.Drawing.Rectangle(x, 2, System.Windows.Forms.TextRenderer.MeasureText(e.Graphics, text.Substring(this.typedLength), this.Font, this.Size, flags).Width, this.Height - 4);
+				int x = 2 + System.Windows.Forms.TextRenderer.MeasureText(e.Graphics, text.Substring(0, from), this.Font, this.Size, flags).Width;
+				System.Drawing.Rectangle selected = new System.Drawing.Rectangle(x, 2, System.Windows.Forms.TextRenderer.MeasureText(e.Graphics, text.Substring(from), this.Font, this.Size, flags).Width, this.Height - 4);
 				e.Graphics.FillRectangle(System.Drawing.SystemBrushes.Highlight, selected);
-				System.Windows.Forms.TextRenderer.DrawText(e.Graphics, text.Substring(this.typedLength), this.Font, selected, System.Drawing.SystemColors.HighlightText, flags);
+				System.Windows.Forms.TextRenderer.DrawText(e.Graphics, text.Substring(from), this.Font, selected, System.Drawing.SystemColors.HighlightText, flags);
 			}
-			System.Windows.Forms.ControlPaint.DrawComboButton(e.Graphics, this.Width - 18, 1, 17, this.Height - 2, System.Windows.Forms.ButtonState.Flat);
+			System.Windows.Forms.ControlPaint.DrawComboButton(e.Graphics, this.Width - button - 1, 1, button, this.Height - 2, System.Windows.Forms.ButtonState.Flat);
 		}
 
 		/// <summary>A click drops down the rows' display texts; picking one selects its row.</summary>
 		protected override void OnMouseDown(System.Windows.Forms.MouseEventArgs e)
 		{
-			// Where the text takes typing, a click on it takes the focus; the arrow drops the list down.
+			// Where the text takes typing, a click on it takes the focus (and ends a selection); the arrow drops the list down.
+			this.allSelected = false;
 			if (e.Button != System.Windows.Forms.MouseButtons.Left || ((this.autoSuggest.Active || this.Editable) && e.X < this.Width - 18))
 			{
 				this.Focus();
@@ -346,6 +362,9 @@ namespace Infragistics.Win.UltraWinGrid
 			System.Drawing.Point at = form.PointToClient(this.PointToScreen(new System.Drawing.Point(0, this.Height)));
 			this.rowList.Bounds = new System.Drawing.Rectangle(at.X, at.Y, Math.Max(this.Width, this.DropDownWidth), Math.Min(8, Math.Max(1, this.Rows.Count)) * this.rowList.ItemHeight + 4);
 			this.rowList.Visible = this.Rows.Count > 0;
+			// An emptied list is hidden and no longer dropped down (rows drop it down again).
+			if (this.Rows.Count == 0)
+				this.IsDroppedDown = false;
 			this.rowList.BringToFront();
 		}
 
@@ -378,6 +397,7 @@ namespace Infragistics.Win.UltraWinGrid
 		protected override void OnTextChanged(EventArgs e)
 		{
 			base.OnTextChanged(e);
+			this.allSelected = false;
 			this.Invalidate();
 		}
 

@@ -29,12 +29,13 @@ namespace Infragistics.Win.UltraWinGrid
 
 		/// <summary>
 		/// An alpha level between 1 and 254 on the layout's appearance draws the rows that much opaque over the background
-		/// picture (1: the picture alone shows, 255 or unset: the rows as they are).
+		/// picture (1: the picture alone shows, 255 or unset: the rows as they are), unless the appearance's foreground alpha
+		/// is Opaque (the level then fades none of the rows' text).
 		/// </summary>
 		protected override void OnPaint(PaintEventArgs e)
 		{
 			short alpha = this.displayLayout.Appearance.AlphaLevel;
-			if (alpha <= 0 || alpha >= 255 || this.ClientSize.Width <= 0 || this.ClientSize.Height <= 0)
+			if (alpha <= 0 || alpha >= 255 || this.displayLayout.Appearance.ForegroundAlpha == Alpha.Opaque || this.ClientSize.Width <= 0 || this.ClientSize.Height <= 0)
 			{
 				this.PaintGrid(e);
 				return;

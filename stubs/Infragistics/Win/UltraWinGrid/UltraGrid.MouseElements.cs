@@ -54,14 +54,43 @@ namespace Infragistics.Win.UltraWinGrid
 			return color;
 		}
 
-		/// <summary>The back colour of the cell's appearance, else its column's cell appearance, else its row's (Empty: none).</summary>
+		/// <summary>The back colour of the cell's appearance, else its data error colour, else its column's cell appearance, else its row's (Empty: none).</summary>
 		private Color CellBackColor(UltraGridCell cell)
 		{
 			if (cell.HasAppearance && !cell.Appearance.BackColor.IsEmpty)
 				return cell.Appearance.BackColor;
+			Color errorBack = this.DataErrorColor(cell, true);
+			if (!errorBack.IsEmpty)
+				return errorBack;
+			Appearance valueAppearance = ValueBasedAppearance(cell);
+			if (valueAppearance != null && !valueAppearance.BackColor.IsEmpty)
+				return valueAppearance.BackColor;
 			if (cell.Column.HasCellAppearance && !cell.Column.CellAppearance.BackColor.IsEmpty)
 				return cell.Column.CellAppearance.BackColor;
-			return this.RowColor(cell.Row, true);
+			Color rowColor = this.RowColor(cell.Row, true);
+			return rowColor.IsEmpty ? this.AlphaLevelBackColor(cell.Row.Band, o => o.CellAppearance, SystemColors.Window) : rowColor;
+		}
+
+		/// <summary>
+		/// Where the band's, else the layout's override appearance (part) takes its alpha level for its back colour, that back colour
+		/// (else the default) at that level, so a background picture shows through; Empty otherwise.
+		/// </summary>
+		private Color AlphaLevelBackColor(UltraGridBand band, Func<UltraGridOverride, Appearance> part, Color defaultBack)
+		{
+			foreach (UltraGridOverride settings in new[] { band.Override, this.displayLayout.Override })
+			{
+				Appearance appearance = settings == null ? null : part(settings);
+				if (appearance != null && appearance.BackColorAlpha == Alpha.UseAlphaLevel && appearance.AlphaLevel > 0)
+					return Color.FromArgb(Math.Min(255, (int)appearance.AlphaLevel), appearance.BackColor.IsEmpty ? defaultBack : appearance.BackColor);
+			}
+			return Color.Empty;
+		}
+
+		/// <summary>The appearance the column's value-based appearance gives the cell's value (null where none applies).</summary>
+		private static Appearance ValueBasedAppearance(UltraGridCell cell)
+		{
+			ConditionValueAppearance conditions = cell.Column.ValueBasedAppearance as ConditionValueAppearance;
+			return conditions == null || cell.Row.ListObject == null ? null : conditions.GetAppearance(cell.Value);
 		}
 
 		/// <summary>The layout appearance's background picture behind the rows (stretched over the grid, else tiled).</summary>
@@ -81,7 +110,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private int RowSelectorWidth(UltraGridBand band)
 		{
 			DefaultableBoolean show = band.Override.RowSelectors != DefaultableBoolean.Default ? band.Override.RowSelectors : this.displayLayout.Override.RowSelectors;
-			return show == DefaultableBoolean.True ? BandIndent : 0;
+			return show == DefaultableBoolean.True ? Infragistics.Win.Touch.UltraTouchProvider.Scale(this, BandIndent) : 0;
 		}
 
 		/// <summary>A row's selector left of its cells, in its selector appearance's back colour, marked where the row is active.</summary>
@@ -91,9 +120,14 @@ namespace Infragistics.Win.UltraWinGrid
 			if (width == 0)
 				return;
 			Rectangle box = new Rectangle(x, y, width, this.LineHeight);
-			using (Brush back = new SolidBrush(row.RowSelectorAppearance.BackColor.IsEmpty ? SystemColors.Control : row.RowSelectorAppearance.BackColor))
+			// A row in error has its selector in the data error row selector appearance's colour, with the error mark.
+			bool inError = this.RowDataError(row) != null;
+			Color errorBack = inError ? this.DataErrorAppearanceColor(row.Band, o => o.DataErrorRowSelectorAppearance, true) : Color.Empty;
+			using (Brush back = new SolidBrush(!errorBack.IsEmpty ? errorBack : row.RowSelectorAppearance.BackColor.IsEmpty ? SystemColors.Control : row.RowSelectorAppearance.BackColor))
 				graphics.FillRectangle(back, box);
 			graphics.DrawRectangle(SystemPens.ControlDark, box.X, box.Y, box.Width - 1, box.Height - 1);
+			if (inError)
+				DrawDataErrorMark(graphics, box);
 			if (row == this.ActiveRow)
 			{
 				int middle = box.Y + box.Height / 2;

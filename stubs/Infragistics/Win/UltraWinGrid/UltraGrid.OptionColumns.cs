@@ -15,9 +15,15 @@ namespace Infragistics.Win.UltraWinGrid
 			return column.Style == ColumnStyle.RadioButton || column.Style == ColumnStyle.RadioButtonGroup;
 		}
 
-		private static void DrawOption(Graphics graphics, Rectangle cellBounds, object value)
+		/// <summary>The size of a cell's check box or option button, larger under touch metrics.</summary>
+		private int GlyphSize
 		{
-			ControlPaint.DrawRadioButton(graphics, cellBounds.X + 3, cellBounds.Y + (cellBounds.Height - 13) / 2, 13, 13, ButtonState.Flat | (value is bool && (bool)value ? ButtonState.Checked : ButtonState.Normal));
+			get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 13); }
+		}
+
+		private void DrawOption(Graphics graphics, Rectangle cellBounds, object value)
+		{
+			ControlPaint.DrawRadioButton(graphics, cellBounds.X + 3, cellBounds.Y + (cellBounds.Height - this.GlyphSize) / 2, this.GlyphSize, this.GlyphSize, ButtonState.Flat | (value is bool && (bool)value ? ButtonState.Checked : ButtonState.Normal));
 		}
 
 		/// <summary>Clears the picks of the picked cell's column in the other rows its style groups it with.</summary>

@@ -23,8 +23,8 @@ namespace Infragistics.Win.UltraWinGrid
 					look.Changed += this.OnScrollBarLookChanged;
 			}
 			if (this.hScrollBar != null)
-				this.hScrollBar.Height = look != null && look.HorizontalScrollBarHeight > 0 ? look.HorizontalScrollBarHeight : SystemInformation.HorizontalScrollBarHeight;
-			bool needed = linesHeight > this.ClientSize.Height;
+				this.hScrollBar.Height = look != null && look.HorizontalScrollBarHeight > 0 ? look.HorizontalScrollBarHeight : Infragistics.Win.Touch.UltraTouchProvider.Scale(this, SystemInformation.HorizontalScrollBarHeight);
+			bool needed = linesHeight > this.RowsAreaHeight;
 			if (needed && this.vScrollBar == null)
 			{
 				this.vScrollBar = new VScrollBar { Dock = DockStyle.Right };
@@ -40,16 +40,33 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 			if (this.vScrollBar == null)
 				return;
-			this.vScrollBar.Width = look != null && look.VerticalScrollBarWidth > 0 ? look.VerticalScrollBarWidth : SystemInformation.VerticalScrollBarWidth;
+			this.vScrollBar.Width = look != null && look.VerticalScrollBarWidth > 0 ? look.VerticalScrollBarWidth : Infragistics.Win.Touch.UltraTouchProvider.Scale(this, SystemInformation.VerticalScrollBarWidth);
 			if (needed)
 			{
 				this.vScrollBar.SmallChange = this.LineHeight;
-				this.vScrollBar.LargeChange = Math.Max(1, this.ClientSize.Height);
+				this.vScrollBar.LargeChange = Math.Max(1, this.RowsAreaHeight);
 				this.vScrollBar.Maximum = linesHeight - 1;
 				if (this.vScrollBar.Value != this.scrollOffset)
 					this.vScrollBar.Value = Math.Max(0, Math.Min(this.scrollOffset, this.vScrollBar.Maximum));
 			}
-			this.vScrollBar.Visible = needed;
+			// The columns give up the scroll bar's width while it shows, so the lines are drawn again when it comes or goes.
+			if (this.vScrollBar.Visible != needed)
+			{
+				this.vScrollBar.Visible = needed;
+				this.Invalidate();
+			}
+		}
+
+		/// <summary>The height the lines are shown in: the grid's, less the horizontal scroll bar while it shows.</summary>
+		private int RowsAreaHeight
+		{
+			get { return this.ClientSize.Height - (this.hScrollBar != null && this.hScrollBar.Visible ? this.hScrollBar.Height : 0); }
+		}
+
+		/// <summary>The width the lines are shown in: the grid's, less the vertical scroll bar while it shows.</summary>
+		private int RowsAreaWidth
+		{
+			get { return this.ClientSize.Width - (this.vScrollBar != null && this.vScrollBar.Visible ? this.vScrollBar.Width : 0); }
 		}
 
 		private void OnScrollBarLookChanged(object sender, EventArgs e)

@@ -23,6 +23,8 @@ namespace Infragistics.Win.UltraWinGrid
 			this.displayLayout.Grid = this;
 			this.selected = new Selected(this);
 			this.HookGroupByMouse();
+			this.HookDataErrorTips();
+			this.HookColumnSizing();
 		}
 
 		public event ErrorEventHandler Error;
@@ -356,7 +358,8 @@ namespace Infragistics.Win.UltraWinGrid
 					return;
 				value.ExpandAncestors();
 				this.ScrollRowIntoView(value);
-				if (this.currencyManager != null && value.ParentCollection == this.rows && value.ListObject != null && this.currencyManager.Position != value.Index)
+				// A row not yet in the binding context's list (one just added, not committed) leaves its position as it is.
+				if (this.currencyManager != null && value.ParentCollection == this.rows && value.ListObject != null && this.currencyManager.Position != value.Index && value.Index < this.currencyManager.Count)
 					this.currencyManager.Position = value.Index;
 				if (this.EventManager.IsEnabled(GridEventIds.AfterRowActivate) && this.AfterRowActivate != null)
 					this.AfterRowActivate(this, EventArgs.Empty);
@@ -416,7 +419,11 @@ namespace Infragistics.Win.UltraWinGrid
 		public void SetDataBinding(object dataSource, string dataMember)
 		{
 			this.dataMember = dataMember;
-			this.DataSource = dataSource;
+			// Binding again what is bound binds afresh.
+			if (dataSource != null && dataSource == this.dataSource && !this.initializing)
+				this.Bind();
+			else
+				this.DataSource = dataSource;
 		}
 
 		/// <summary>Raises BeforeSelectChange; true when a handler cancelled the change.</summary>
@@ -482,6 +489,7 @@ namespace Infragistics.Win.UltraWinGrid
 			// The calc manager's formulas follow the list's changes.
 			if (this.calcManager != null)
 				this.calcManager.OnGridChanged(this);
+			UltraGridRow.FilterInputVersion++;
 			if (e.ListChangedType != ListChangedType.ItemChanged)
 				this.ListVersion++;
 			if (e.ListChangedType != ListChangedType.Reset)
@@ -490,6 +498,7 @@ namespace Infragistics.Win.UltraWinGrid
 			this.selected.Cells.Reset();
 			this.activeRow = null;
 			this.InitializeRows(this.rows);
+			this.InitializeTemplateRow();
 			this.Invalidate();
 		}
 
@@ -504,6 +513,12 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.dataSource; }
 			set
 			{
+				// The list bound already, set again (same member), keeps the layout: its rows are read afresh, as on a reset of the list.
+				if (value != null && value == this.dataSource && this.list is IBindingList && !this.initializing && this.dataMember == this.boundDataMember)
+				{
+					this.OnListChanged(this.list, new ListChangedEventArgs(ListChangedType.Reset, -1));
+					return;
+				}
 				this.dataSource = value;
 				if (this.initializing)
 					this.bindPending = true;
@@ -654,6 +669,15 @@ namespace Infragistics.Win.UltraWinGrid
 				this.Error(this, e);
 		}
 
+		/// <summary>A value entered that its cell refuses: raises Error (a data error) and, unless a handler cancels, shows the grid's own message.</summary>
+		internal void OnDataError(Exception exception)
+		{
+			ErrorEventArgs e = new ErrorEventArgs(exception) { ErrorType = ErrorType.Data };
+			this.OnError(e);
+			if (!e.Cancel)
+				MessageBox.Show(this.FindForm(), "The value could not be saved: " + exception.Message, "Data Error", MessageBoxButtons.OK, MessageBoxIcon.Error);
+		}
+
 		internal bool DeleteRow(UltraGridRow row)
 		{
 			DeleteListObject(row.ListObject);
@@ -687,8 +711,13 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
+		/// <summary>Whether a list was bound before; the data member last bound.</summary>
+		private bool boundOnce;
+		private string boundDataMember;
+
 		private void Bind()
 		{
+			this.boundDataMember = this.dataMember;
 			if (this.list is IBindingList)
 				((IBindingList)this.list).ListChanged -= this.OnListChanged;
 			this.list = this.dataSource == null ? null : ListBindingHelper.GetList(this.dataSource, this.BoundMember) as IList;
@@ -707,13 +736,23 @@ namespace Infragistics.Win.UltraWinGrid
 			{
 				ITypedList typedList = this.list as ITypedList;
 				string listName = typedList != null ? typedList.GetListName(null) : ListBindingHelper.GetListName(this.list, null);
-				// A list with no name leaves the band the key it has (the designer's band key).
+				// A list with no name leaves the band the key it has (the designer's band key); a list of another name than the band's,
+				// bound after another list, starts the band afresh, as the earlier layout's columns are not for it.
+				if (this.boundOnce && !string.IsNullOrEmpty(listName) && listName != band.Key)
+				{
+					band.Columns.Clear();
+					band.SortedColumns.Clear();
+				}
+				this.boundOnce = true;
 				if (!string.IsNullOrEmpty(listName) || band.Key == null)
 					band.Key = listName;
 				this.AddColumns(band, null);
 				if (this.list is IBindingList)
 					((IBindingList)this.list).ListChanged += this.OnListChanged;
 			}
+			// A docked grid bound once its form's window is made (e.g. in Load) has its docked size, as on Windows, for a layout sized by it.
+			if (this.Dock != DockStyle.None && this.Parent != null && this.Parent.IsHandleCreated)
+				this.Parent.PerformLayout();
 			if (this.InitializeLayout != null)
 				this.InitializeLayout(this, new InitializeLayoutEventArgs(this.displayLayout));
 			this.InitializeRows(this.rows);
@@ -939,7 +978,8 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			get
 			{
-				int height = Math.Max(this.Font.Height + 6, this.displayLayout.Override.DefaultRowHeight);
+				// Under touch metrics a line is half as high again.
+				int height = Math.Max(Infragistics.Win.Touch.UltraTouchProvider.Scale(this, this.Font.Height + 6), this.displayLayout.Override.DefaultRowHeight);
 				RowSizing sizing = this.displayLayout.Override.RowSizing;
 				if (sizing == RowSizing.AutoFixed || sizing == RowSizing.AutoFree)
 					foreach (UltraGridBand band in this.displayLayout.Bands)
@@ -967,8 +1007,9 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			List<object> lines = new List<object>();
 			this.AddGroupByBoxLines(lines);
+			this.AddAddNewBoxLines(lines);
 			AddLines(this.rows, lines);
-			this.scrollOffset = Math.Max(0, Math.Min(this.scrollOffset, lines.Count * this.LineHeight - this.ClientSize.Height));
+			this.scrollOffset = Math.Max(0, Math.Min(this.scrollOffset, lines.Count * this.LineHeight - this.RowsAreaHeight));
 			return lines;
 		}
 
@@ -985,7 +1026,9 @@ namespace Infragistics.Win.UltraWinGrid
 			if (rows.Band.ColHeadersVisible)
 			{
 				this.AddGroupHeaderLine(rows, lines);
-				lines.Add(rows);
+				// The headers take the band's ColHeaderLines lines.
+				for (int headerLine = Math.Max(1, rows.Band.ColHeaderLines); headerLine > 0; headerLine--)
+					lines.Add(rows);
 			}
 			if (this.ShowsFilterRow(rows.Band))
 			{
@@ -993,12 +1036,12 @@ namespace Infragistics.Win.UltraWinGrid
 				lines.Add(rows.FilterRow);
 			}
 			if (addRow && addRowOnTop)
-				lines.Add(rows.TemplateAddRow);
+				lines.Add(rows.AddRow ?? rows.TemplateAddRow);
 			// A summary line (a List<SummaryValue>) lists the summaries shown on it.
 			lines.AddRange(rows.SummaryValues.GetLines(true));
 			foreach (UltraGridRow row in rows)
 			{
-				if (row.HiddenResolved)
+				if (row.HiddenResolved || (addRow && row == rows.AddRow))
 					continue;
 				lines.Add(row);
 				AddAutoPreviewLine(row, lines);
@@ -1007,7 +1050,7 @@ namespace Infragistics.Win.UltraWinGrid
 						AddLines(childRows, lines);
 			}
 			if (addRow && !addRowOnTop)
-				lines.Add(rows.TemplateAddRow);
+				lines.Add(rows.AddRow ?? rows.TemplateAddRow);
 			lines.AddRange(rows.SummaryValues.GetLines(false));
 		}
 
@@ -1023,9 +1066,9 @@ namespace Infragistics.Win.UltraWinGrid
 			// A text column whose width was set keeps it; the others share what is left.
 			int setWidths = columns.Where(c => c.Style != ColumnStyle.Button && c.WidthSet).Sum(c => c.Width);
 			int textColumns = columns.Count(c => c.Style != ColumnStyle.Button && !c.WidthSet);
-			int room = Math.Max(0, this.ClientSize.Width - indent - buttonColumns * buttonWidth);
+			int room = Math.Max(0, this.RowsAreaWidth - indent - buttonColumns * buttonWidth);
 			int width = textColumns == 0 ? 0 : Math.Max(0, room - setWidths) / textColumns;
-			// A set width that overruns the grid is narrowed to the room left.
+			// Where the columns are auto-fitted, a set width that overruns the grid is narrowed to the room left (else the grid scrolls sideways).
 			int setUsed = 0;
 			List<KeyValuePair<UltraGridColumn, Rectangle>> bounds = new List<KeyValuePair<UltraGridColumn, Rectangle>>();
 			// Unless the columns are auto-fitted, a shared width is at least the caption's; wider lines scroll sideways (hScrollBar).
@@ -1036,9 +1079,11 @@ namespace Infragistics.Win.UltraWinGrid
 			int fixedLeft = indent;
 			foreach (UltraGridColumn column in columns)
 			{
-				int columnWidth = column.Style == ColumnStyle.Button ? buttonWidth : column.WidthSet ? (fit > 0 ? (int)(column.Width * fit) : Math.Min(column.Width, Math.Max(0, room - setUsed))) : width;
+				int columnWidth = column.Style == ColumnStyle.Button ? buttonWidth : column.WidthSet ? (fit > 0 ? (int)(column.Width * fit) : autoFit ? Math.Min(column.Width, Math.Max(0, room - setUsed)) : column.Width) : width;
 				if (!autoFit && column.Style != ColumnStyle.Button && !column.WidthSet)
 					columnWidth = Math.Max(columnWidth, TextRenderer.MeasureText(column.Header.Caption ?? column.Key ?? string.Empty, this.Font).Width + 16);
+				if (column.Style != ColumnStyle.Button && !column.WidthSet)
+					column.ShownWidth = columnWidth;
 				if (column.Style != ColumnStyle.Button && column.WidthSet)
 					setUsed += columnWidth;
 				// A column fixed on the left stays at the left edge and the others scroll under it.
@@ -1059,9 +1104,9 @@ namespace Infragistics.Win.UltraWinGrid
 			for (int i = 0; i < columns.Count; i++)
 				if (columns[i].Header.FixOnRight == DefaultableBoolean.True)
 					fixedRight += columns[i].Style == ColumnStyle.Button ? buttonWidth : bounds[i].Value.Width;
-			if (fixedRight > 0 && x > this.ClientSize.Width)
+			if (fixedRight > 0 && x > this.RowsAreaWidth)
 			{
-				int edge = this.ClientSize.Width - fixedRight;
+				int edge = this.RowsAreaWidth - fixedRight;
 				for (int i = 0; i < bounds.Count; i++)
 				{
 					Rectangle r = bounds[i].Value;
@@ -1070,8 +1115,8 @@ namespace Infragistics.Win.UltraWinGrid
 						bounds[i] = new KeyValuePair<UltraGridColumn, Rectangle>(columns[i], new Rectangle(edge, y, r.Width, r.Height));
 						edge += r.Width;
 					}
-					else if (r.Right > this.ClientSize.Width - fixedRight)
-						bounds[i] = new KeyValuePair<UltraGridColumn, Rectangle>(columns[i], new Rectangle(Math.Min(r.X, this.ClientSize.Width - fixedRight), y, Math.Max(0, this.ClientSize.Width - fixedRight - Math.Min(r.X, this.ClientSize.Width - fixedRight)), r.Height));
+					else if (r.Right > this.RowsAreaWidth - fixedRight)
+						bounds[i] = new KeyValuePair<UltraGridColumn, Rectangle>(columns[i], new Rectangle(Math.Min(r.X, this.RowsAreaWidth - fixedRight), y, Math.Max(0, this.RowsAreaWidth - fixedRight - Math.Min(r.X, this.RowsAreaWidth - fixedRight)), r.Height));
 				}
 			}
 			return bounds;
@@ -1148,12 +1193,27 @@ namespace Infragistics.Win.UltraWinGrid
 			for (int i = 0; i < lines.Count; i++)
 			{
 				RowsCollection captionRows = lines[i] as RowsCollection;
-				if (captionRows == null)
+				if (captionRows == null || IsNextHeaderLine(lines, i))
 					continue;
 				foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(captionRows.Band, i * this.LineHeight - this.scrollOffset))
-					headers.Add(new KeyValuePair<HeaderBase, Rectangle>(bounds.Key.Header, bounds.Value));
+					headers.Add(new KeyValuePair<HeaderBase, Rectangle>(bounds.Key.Header, new Rectangle(bounds.Value.X, bounds.Value.Y, bounds.Value.Width, this.LineHeight * HeaderLineCount(lines, i))));
 			}
 			return headers;
+		}
+
+		/// <summary>Whether the line is a second or later line of a band's headers (ColHeaderLines).</summary>
+		private static bool IsNextHeaderLine(List<object> lines, int index)
+		{
+			return index > 0 && lines[index] is RowsCollection && lines[index - 1] == lines[index];
+		}
+
+		/// <summary>How many lines the headers starting at the line take.</summary>
+		private static int HeaderLineCount(List<object> lines, int index)
+		{
+			int count = 1;
+			while (index + count < lines.Count && lines[index + count] == lines[index])
+				count++;
+			return count;
 		}
 
 		/// <summary>The grid's element covers the client area; its header elements are laid out again on next use.</summary>
@@ -1173,7 +1233,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Shows the horizontal scrollbar while the widest line is wider than the grid, and hides it (scrolled back) when not.</summary>
 		private void UpdateHorizontalScrollBar()
 		{
-			bool needed = this.linesWidth > this.ClientSize.Width + 1;
+			bool needed = this.linesWidth > this.RowsAreaWidth + 1;
 			if (needed && this.hScrollBar == null)
 			{
 				this.hScrollBar = new HScrollBar { Dock = DockStyle.Bottom, SmallChange = 20 };
@@ -1184,7 +1244,7 @@ namespace Infragistics.Win.UltraWinGrid
 				return;
 			if (needed)
 			{
-				this.hScrollBar.LargeChange = Math.Max(1, this.ClientSize.Width);
+				this.hScrollBar.LargeChange = Math.Max(1, this.RowsAreaWidth);
 				this.hScrollBar.Maximum = this.linesWidth;
 			}
 			else if (this.hScrollBar.Value != 0)
@@ -1204,9 +1264,9 @@ namespace Infragistics.Win.UltraWinGrid
 				return;
 			int indent = this.RowIndent(column.Band) + this.RowSelectorWidth(column.Band);
 			Rectangle bounds = all[index].Value;
-			int room = this.ClientSize.Width - indent;
+			int room = this.RowsAreaWidth - indent;
 			int target = leftAlign || bounds.X - indent < saved ? bounds.X - indent : bounds.Right - indent > saved + room ? bounds.Right - indent - room : saved;
-			this.hScrollOffset = Math.Max(0, Math.Min(target, all[all.Count - 1].Value.Right - this.ClientSize.Width));
+			this.hScrollOffset = Math.Max(0, Math.Min(target, all[all.Count - 1].Value.Right - this.RowsAreaWidth));
 			if (this.hScrollBar != null)
 				this.hScrollBar.Value = Math.Max(this.hScrollBar.Minimum, Math.Min(this.hScrollOffset, this.hScrollBar.Maximum));
 			this.Invalidate();
@@ -1220,6 +1280,8 @@ namespace Infragistics.Win.UltraWinGrid
 			base.OnPaint(e);
 			this.DrawImageBackground(e.Graphics);
 			List<object> lines = this.GetLines();
+			// The vertical scroll bar comes or goes before the columns are laid out beside it.
+			this.UpdateVerticalScrollBar(lines.Count * this.LineHeight);
 			TextFormatFlags flags = TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix;
 			for (int i = 0; i < lines.Count; i++)
 			{
@@ -1228,7 +1290,7 @@ namespace Infragistics.Win.UltraWinGrid
 					this.DrawCardArea(e.Graphics, lines, i);
 					continue;
 				}
-				if (this.DrawGroupByLine(e.Graphics, lines, i))
+				if (this.DrawGroupByLine(e.Graphics, lines, i) || this.DrawAddNewBoxLine(e.Graphics, lines, i))
 					continue;
 				if (this.DrawFilterOperatorLine(e.Graphics, lines, i, flags) || this.DrawGroupHeaderLine(e.Graphics, lines, i, flags))
 					continue;
@@ -1244,6 +1306,8 @@ namespace Infragistics.Win.UltraWinGrid
 				if (this.DrawAutoPreviewLine(e.Graphics, lines[i], y, flags))
 					continue;
 				RowsCollection captionRows = lines[i] as RowsCollection;
+				if (IsNextHeaderLine(lines, i))
+					continue;
 				UltraGridRow row = lines[i] as UltraGridRow;
 				UltraGridBand band = captionRows != null ? captionRows.Band : row.Band;
 				// The active row (where active appearances are on) and the selected rows are highlighted in the active row appearance's
@@ -1257,8 +1321,15 @@ namespace Infragistics.Win.UltraWinGrid
 				if (row != null && row.ListObject == null)
 					using (Brush tint = new SolidBrush(filterRow ? (filterBack.IsEmpty ? SystemColors.Info : filterBack) : SystemColors.ControlLight))
 						e.Graphics.FillRectangle(tint, this.RowIndent(band), y, this.ClientSize.Width, this.LineHeight);
+				// A row appearance that takes its alpha level fills the row at that level (under its cells).
+				Color rowAlphaBack = row != null && row.ListObject != null ? this.AlphaLevelBackColor(band, o => o.RowAppearance, SystemColors.Window) : Color.Empty;
+				if (!rowAlphaBack.IsEmpty)
+					using (Brush fill = new SolidBrush(rowAlphaBack))
+						e.Graphics.FillRectangle(fill, this.RowIndent(band), y, this.RowsAreaWidth, this.LineHeight);
 				// An empty filter row shows the layout's prompt.
 				if (filterRow && this.DrawFilterRowPrompt(e.Graphics, row, y, flags))
+					continue;
+				if (row != null && !filterRow && IsTemplateRow(row) && this.DrawTemplateAddRowPrompt(e.Graphics, row, y, flags))
 					continue;
 				if (row != null && !filterRow)
 					this.DrawRowSelector(e.Graphics, row, this.RowIndent(band), y);
@@ -1274,12 +1345,22 @@ namespace Infragistics.Win.UltraWinGrid
 				foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(band, y))
 				{
 					Rectangle cellBounds = bounds.Value;
+					// Headers of several lines are that much higher, their captions wrapped.
+					int headerLines = captionRows != null ? HeaderLineCount(lines, i) : 1;
+					if (headerLines > 1)
+						cellBounds.Height = headerLines * this.LineHeight;
 					Rectangle textBounds = Rectangle.Inflate(cellBounds, -3, 0);
 					if (captionRows != null)
 					{
 						bool headerSelected = this.selected.Columns.Contains(bounds.Key.Header);
-						// A header's own appearance sets its back colour.
-						Color headerBack = headerSelected ? SystemColors.Highlight : bounds.Key.Header.Appearance.BackColor.IsEmpty ? SystemColors.Control : bounds.Key.Header.Appearance.BackColor;
+						// A header's own appearance sets its colours, else the band's or the layout's header appearance.
+						Func<Func<Appearance, Color>, Color> headerColor = part => new[] { bounds.Key.Header.Appearance, band.Override.HeaderAppearance, this.displayLayout.Override.HeaderAppearance }.Select(a => a == null ? Color.Empty : part(a)).FirstOrDefault(c => !c.IsEmpty);
+						Color headerBack = headerSelected ? SystemColors.Highlight : headerColor(a => a.BackColor).IsEmpty ? SystemColors.Control : headerColor(a => a.BackColor);
+						// A header appearance that takes its alpha level lets a background picture show through its back colour.
+						Color headerAlphaBack = headerSelected ? Color.Empty : this.AlphaLevelBackColor(band, o => o.HeaderAppearance, headerBack);
+						if (!headerAlphaBack.IsEmpty)
+							headerBack = Color.FromArgb(headerAlphaBack.A, headerBack);
+						Color headerFore = headerSelected ? SystemColors.HighlightText : headerColor(a => a.ForeColor).IsEmpty ? SystemColors.ControlText : headerColor(a => a.ForeColor);
 						using (Brush back = new SolidBrush(headerBack))
 							e.Graphics.FillRectangle(back, cellBounds);
 						e.Graphics.DrawRectangle(SystemPens.ControlDark, cellBounds.X, cellBounds.Y, cellBounds.Width - 1, cellBounds.Height - 1);
@@ -1298,7 +1379,7 @@ namespace Infragistics.Win.UltraWinGrid
 							right -= 12;
 						}
 						textBounds.Width = Math.Max(0, right - textBounds.X);
-						TextRenderer.DrawText(e.Graphics, bounds.Key.Header.Caption, this.Font, textBounds, headerSelected ? SystemColors.HighlightText : SystemColors.ControlText, flags);
+						TextRenderer.DrawText(e.Graphics, bounds.Key.Header.Caption, this.Font, textBounds, headerFore, headerLines > 1 ? (flags & ~TextFormatFlags.SingleLine & ~TextFormatFlags.VerticalCenter) | TextFormatFlags.WordBreak : flags);
 						if (this.AllowsRowSummaries(band))
 							TextRenderer.DrawText(e.Graphics, "\u03A3", this.Font, new Rectangle(cellBounds.Right - this.LineHeight, cellBounds.Y, this.LineHeight, cellBounds.Height), SystemColors.ControlText, flags | TextFormatFlags.HorizontalCenter);
 						continue;
@@ -1328,7 +1409,7 @@ namespace Infragistics.Win.UltraWinGrid
 						if (IsOptionColumn(bounds.Key))
 							DrawOption(e.Graphics, cellBounds, check);
 						else
-						ControlPaint.DrawCheckBox(e.Graphics, cellBounds.X + 3, cellBounds.Y + (cellBounds.Height - 13) / 2, 13, 13, ButtonState.Flat | (check is bool && (bool)check ? ButtonState.Checked : ButtonState.Normal));
+						ControlPaint.DrawCheckBox(e.Graphics, cellBounds.X + 3, cellBounds.Y + (cellBounds.Height - this.GlyphSize) / 2, this.GlyphSize, this.GlyphSize, ButtonState.Flat | (check is bool && (bool)check ? ButtonState.Checked : ButtonState.Normal));
 						continue;
 					}
 					if (bounds.Key.Style == ColumnStyle.Button)
@@ -1345,6 +1426,9 @@ namespace Infragistics.Win.UltraWinGrid
 							TextRenderer.DrawText(e.Graphics, cell.Text, this.Font, button, SystemColors.ControlText, flags | TextFormatFlags.HorizontalCenter);
 						continue;
 					}
+					// A column's own editor that gives an element of its own draws its cells.
+					if (!filterRow && this.DrawEditorElement(e.Graphics, cell, cellBounds))
+						continue;
 					// A control container editor's cells are drawn by its rendering control.
 					Infragistics.Win.UltraWinEditors.UltraControlContainerEditor container = bounds.Key.EditorComponent as Infragistics.Win.UltraWinEditors.UltraControlContainerEditor;
 					if (container != null && container.RenderingControl != null && !filterRow)
@@ -1363,16 +1447,27 @@ namespace Infragistics.Win.UltraWinGrid
 						TextRenderer.DrawText(e.Graphics, ((int)Math.Round(fraction * 100)) + "%", this.Font, bar, SystemColors.ControlText, flags | TextFormatFlags.HorizontalCenter);
 						continue;
 					}
-					// The text in the fore colour of the cell's, else the column's cell appearance, else the row's (grey on the add row and rows a filter leaves out).
+					// The text in the fore colour of the cell's, else its value-based, else the column's cell appearance, else the row's (grey on the add row and rows a filter leaves out).
+					Appearance valueAppearance = ValueBasedAppearance(cell);
 					Color fore = cell.HasAppearance && !cell.Appearance.ForeColor.IsEmpty ? cell.Appearance.ForeColor
+						: valueAppearance != null && !valueAppearance.ForeColor.IsEmpty ? valueAppearance.ForeColor
 						: bounds.Key.HasCellAppearance && !bounds.Key.CellAppearance.ForeColor.IsEmpty ? bounds.Key.CellAppearance.ForeColor : this.RowColor(row, false);
 					if (fore.IsEmpty)
 						fore = this.ForeColor;
+					Color errorFore = cell.HasAppearance && !cell.Appearance.ForeColor.IsEmpty ? Color.Empty : this.DataErrorColor(cell, false);
+					if (!errorFore.IsEmpty)
+						fore = errorFore;
 					if (row.ListObject == null && !filterRow)
 						fore = SystemColors.GrayText;
 					else if (!highlighted)
 						fore = this.PaintFilteredCell(e.Graphics, row, bounds.Key, cellBounds, fore);
+					// A cell in error shows the error mark at its right end.
+					bool inError = this.CellDataError(cell) != null;
+					if (inError)
+						textBounds.Width = Math.Max(0, DataErrorMarkRect(cellBounds).Left - textBounds.X);
 					TextRenderer.DrawText(e.Graphics, cell.Text, this.Font, textBounds, highlighted ? (rowActive ? highlightFore : SystemColors.HighlightText) : fore, flags);
+					if (inError)
+						DrawDataErrorMark(e.Graphics, cellBounds);
 				}
 				if (row != null)
 					e.Graphics.DrawLine(SystemPens.ControlLight, this.RowIndent(band), y + this.LineHeight - 1, this.ClientSize.Width, y + this.LineHeight - 1);
@@ -1460,12 +1555,18 @@ namespace Infragistics.Win.UltraWinGrid
 				base.OnMouseDown(e);
 				return;
 			}
+			// A left press on a sizable header edge sizes its column.
+			if (e.Button == MouseButtons.Left && this.OnColumnSizingMouseDown(e.Location))
+			{
+				base.OnMouseDown(e);
+				return;
+			}
 			if (e.Button == MouseButtons.Left && this.OnCardAreaMouseDown(e.Location))
 			{
 				base.OnMouseDown(e);
 				return;
 			}
-			if (e.Button == MouseButtons.Left && this.OnGroupByMouseDown(e.Location))
+			if (e.Button == MouseButtons.Left && (this.OnGroupByMouseDown(e.Location) || this.OnAddNewBoxMouseDown(e.Location)))
 			{
 				base.OnMouseDown(e);
 				return;
@@ -1592,6 +1693,19 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.editControl == null ? null : this.editControl.Text; }
 		}
 
+		/// <summary>The template add row shows the band's (else the layout's) prompt in its prompt appearance's colour while none of its cells is active.</summary>
+		private bool DrawTemplateAddRowPrompt(Graphics graphics, UltraGridRow row, int y, TextFormatFlags flags)
+		{
+			string prompt = this.BandOverride(row.Band).TemplateAddRowPrompt;
+			if (string.IsNullOrEmpty(prompt))
+				prompt = this.displayLayout.Override.TemplateAddRowPrompt;
+			if (string.IsNullOrEmpty(prompt) || (this.activeCell != null && this.activeCell.Row == row))
+				return false;
+			Rectangle bounds = new Rectangle(this.RowIndent(row.Band) + 3, y, this.ClientSize.Width - this.RowIndent(row.Band) - 6, this.LineHeight);
+			TextRenderer.DrawText(graphics, prompt, this.Font, bounds, AppearanceFore(this.displayLayout.Override.TemplateAddRowPromptAppearance, SystemColors.GrayText), flags);
+			return true;
+		}
+
 		private UltraGridOverride BandOverride(UltraGridBand band)
 		{
 			return band == null ? this.displayLayout.Override : band.Override;
@@ -1665,7 +1779,7 @@ namespace Infragistics.Win.UltraWinGrid
 			return row.ListObject == null && row.ParentCollection != null && row == row.ParentCollection.FilterRow;
 		}
 
-		private static bool IsTemplateRow(UltraGridRow row)
+		internal static bool IsTemplateRow(UltraGridRow row)
 		{
 			return row.ListObject == null && row.ParentCollection != null && !IsFilterRow(row) && !row.IsGroupByRow;
 		}
@@ -1732,6 +1846,8 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 			if (!filterCell && this.EditCheckedItems(cell, bounds.Value))
 				return true;
+			if (!filterCell && this.BeginEditorEdit(cell, bounds.Value))
+				return true;
 			IList items = filterCell ? this.GetFilterOperandItems(cell) : GetListItems(cell.Column);
 			Control control;
 			if (items != null)
@@ -1782,6 +1898,10 @@ namespace Infragistics.Win.UltraWinGrid
 				object value = cell.Value;
 				string text = filterCell ? this.GetFilterOperandText(cell.Row, cell.Column) : value == null || value is DBNull ? string.Empty : value.ToString();
 				TextBox box = new TextBox { BorderStyle = BorderStyle.FixedSingle, Text = typed ?? text };
+				// The cell's text editor edits in this box while the cell is in edit mode (a spell checker reads it there).
+				EditorWithText textEditor = filterCell ? null : cell.EditorResolved as EditorWithText;
+				if (textEditor != null && textEditor.HostControl == null)
+					textEditor.Lend(box);
 				if (filterCell)
 					box.KeyDown += this.OnFilterEditKeyDown;
 				if (filterCell && typed != null)
@@ -1793,7 +1913,6 @@ namespace Infragistics.Win.UltraWinGrid
 					this.SetEditorValue(cell, box.Text);
 					this.RaiseCellChange(cell);
 				};
-				box.PreviewKeyDown += (s, e) => { if (e.KeyCode == Keys.Tab) e.IsInputKey = true; };
 				control = box;
 			}
 			control.Bounds = filterCell ? this.FilterOperandRect(cell.Row, cell.Column, bounds.Value) : bounds.Value;
@@ -1804,6 +1923,7 @@ namespace Infragistics.Win.UltraWinGrid
 				foreach (ValueListItem item in items)
 					list.DropDownWidth = Math.Max(list.DropDownWidth, TextRenderer.MeasureText(item.DisplayText ?? string.Empty, this.Font).Width + SystemInformation.VerticalScrollBarWidth + 4);
 			control.KeyDown += this.OnEditControlKeyDown;
+			control.PreviewKeyDown += (s, e) => { if (e.KeyCode == Keys.Tab) e.IsInputKey = true; };
 			// The second press of a double click lands on the editor that the first press opened: it is the cell's double click.
 			control.MouseDown += (s, e) =>
 			{
@@ -1866,9 +1986,22 @@ namespace Infragistics.Win.UltraWinGrid
 				this.SetEditorValue(cell, text);
 				this.RaiseCellChange(cell);
 			});
-			if (!suggest.Active || column.Style == ColumnStyle.DropDownList || (editor != null && editor.DropDownStyle == DropDownStyle.DropDownList))
+			if (column.Style == ColumnStyle.DropDownList || (editor != null && editor.DropDownStyle == DropDownStyle.DropDownList) || (IsFilterRow(cell.Row) && !suggest.Active))
 				return;
+			// A list cell the column's style lets take text takes typed text; the auto-complete (where its mode completes) completes it.
 			combo.DropDownStyle = ComboBoxStyle.DropDown;
+			if (!suggest.Active)
+			{
+				combo.TextChanged += (s, e) =>
+				{
+					if (combo.SelectedItem == null || ((ValueListItem)combo.SelectedItem).DisplayText != combo.Text)
+					{
+						this.SetEditorValue(cell, combo.Text);
+						this.RaiseCellChange(cell);
+					}
+				};
+				return;
+			}
 			combo.KeyPress += (s, e) =>
 			{
 				if (!e.Handled && suggest.KeyPress(e.KeyChar, combo.Text, combo.SelectionStart, combo.SelectionLength))
@@ -1914,6 +2047,11 @@ namespace Infragistics.Win.UltraWinGrid
 		private void TypeIntoAutoComplete(string typed)
 		{
 			ComboBox combo = this.editControl as ComboBox;
+			if (this.editAutoSuggest == null && combo != null && combo.DropDownStyle == ComboBoxStyle.DropDown && typed != null)
+			{
+				combo.Text = typed;
+				combo.Select(typed.Length, 0);
+			}
 			if (this.editAutoSuggest == null || combo == null)
 				return;
 			if (typed == null)
@@ -1956,6 +2094,8 @@ namespace Infragistics.Win.UltraWinGrid
 
 		private void OnEditControlKeyDown(object sender, KeyEventArgs e)
 		{
+			if (this.hostedEditor != null && this.hostedEditor.IsInputKey(e.KeyData))
+				return;
 			ComboBox combo = sender as ComboBox;
 			if ((e.KeyCode == Keys.Up || e.KeyCode == Keys.Down) && combo != null && combo.DroppedDown)
 				return;
@@ -1994,13 +2134,18 @@ namespace Infragistics.Win.UltraWinGrid
 				ComboBox combo = control as ComboBox;
 				object newValue = null;
 				bool converted = true;
-				if (commit && combo != null && combo.DropDownStyle == ComboBoxStyle.DropDownList)
+				bool hosted = this.EndEditorEdit(control, ref commit, ref newValue);
+				if (hosted)
+					converted = true;
+				else if (commit && combo != null && combo.DropDownStyle == ComboBoxStyle.DropDownList)
 				{
 					converted = combo.SelectedItem != null;
 					newValue = converted ? ((ValueListItem)combo.SelectedItem).DataValue : null;
 				}
 				else if (commit && IsFilterRow(cell.Row))
 					newValue = control.Text;
+				else if (commit && combo != null && combo.Items.OfType<ValueListItem>().Any(i => string.Equals(i.DisplayText, combo.Text, StringComparison.CurrentCultureIgnoreCase)))
+					newValue = combo.Items.OfType<ValueListItem>().First(i => string.Equals(i.DisplayText, combo.Text, StringComparison.CurrentCultureIgnoreCase)).DataValue;
 				else if (commit)
 					converted = this.TryConvert(cell.Column, control.Text, out newValue);
 				this.editControl = null;
@@ -2009,8 +2154,14 @@ namespace Infragistics.Win.UltraWinGrid
 					this.editAutoSuggest.Remove();
 				this.editAutoSuggest = null;
 				cell.ExitEditMode();
-				this.Controls.Remove(control);
-				control.Dispose();
+				if (!hosted)
+				{
+					EditorWithText lent = cell.EditorResolved as EditorWithText;
+					if (lent != null && lent.HostControl == null && lent.TextBox == control)
+						lent.Lend(null);
+					this.Controls.Remove(control);
+					control.Dispose();
+				}
 				if (hadFocus)
 					this.Focus();
 				if (commit && converted)
@@ -2044,7 +2195,8 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 			if (text.Length == 0)
 			{
-				value = type == typeof(string) ? (object)string.Empty : DBNull.Value;
+				// An emptied text cell of a data table's field holds DBNull unless the column asks for an empty string.
+				value = type == typeof(string) && (column.Nullable == Nullable.EmptyString || column.Property == null || column.Property.ComponentType != typeof(System.Data.DataRowView)) ? (object)string.Empty : DBNull.Value;
 				return true;
 			}
 			try
@@ -2070,7 +2222,10 @@ namespace Infragistics.Win.UltraWinGrid
 				return;
 			}
 			object oldValue = cell.Value;
-			if (object.Equals(oldValue, newValue) || ((oldValue == null || oldValue is DBNull) && (newValue == null || newValue is DBNull)))
+			// An empty cell left empty (no text typed) is unchanged.
+			if (object.Equals(oldValue, newValue) || ((oldValue == null || oldValue is DBNull || "".Equals(oldValue)) && (newValue == null || newValue is DBNull || "".Equals(newValue))))
+				return;
+			if (!this.WithinValueLimits(cell.Column, newValue))
 				return;
 			BeforeCellUpdateEventArgs before = new BeforeCellUpdateEventArgs { Cell = cell, NewValue = newValue };
 			if (this.BeforeCellUpdate != null)
@@ -2102,17 +2257,18 @@ namespace Infragistics.Win.UltraWinGrid
 			this.Invalidate();
 		}
 
-		/// <summary>Adds a row to the template row's list with the values its cells hold, raises InitializeRow for it, makes it active and starts the template row afresh.</summary>
-		private UltraGridRow AddRowFromTemplate(UltraGridRow templateRow)
+		/// <summary>Adds a row to the template row's list with the values its cells hold (shown in the add row's place until updated), raises InitializeRow for it, makes it active and starts the template row afresh.</summary>
+		internal UltraGridRow AddRowFromTemplate(UltraGridRow templateRow)
 		{
 			RowsCollection rows = templateRow.ParentCollection;
 			UltraGridRow row = rows.AddNewRow();
 			if (row == null)
 				return null;
+			rows.AddRow = row;
 			foreach (UltraGridColumn column in row.Band.Columns)
 			{
 				object value = templateRow.Cells[column].Value;
-				if (value != null && column.Property != null && !column.Property.IsReadOnly)
+				if (value != null && !(value is DBNull) && column.Property != null && !column.Property.IsReadOnly)
 				{
 					try
 					{
@@ -2354,8 +2510,8 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 			if (index * this.LineHeight < this.scrollOffset)
 				this.scrollOffset = index * this.LineHeight;
-			else if ((index + 1) * this.LineHeight > this.scrollOffset + this.ClientSize.Height)
-				this.scrollOffset = (index + 1) * this.LineHeight - this.ClientSize.Height;
+			else if ((index + 1) * this.LineHeight > this.scrollOffset + this.RowsAreaHeight)
+				this.scrollOffset = (index + 1) * this.LineHeight - this.RowsAreaHeight;
 			this.Invalidate();
 		}
 

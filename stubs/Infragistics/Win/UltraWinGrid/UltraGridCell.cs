@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a grid cell: its value is the column's field of the row's list object (shown through the column's value list); a value the field refuses raises the grid's Error event, one it takes raises AfterCellUpdate.
+// Stand-in for the vendor control library (not its code): a grid cell: its value is the column's field of the row's list object (an add-row cell's DBNull or default until set; shown through the column's value list); a value the field refuses raises the grid's Error event, one it takes raises AfterCellUpdate.
 using System;
 
 namespace Infragistics.Win.UltraWinGrid
@@ -31,12 +31,17 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			get
 			{
+				// An add-row cell of a bound column holds the column's DefaultCellValue, else DBNull, until set.
+				if (this.Column.Property != null && this.unboundValue == null && UltraGrid.IsTemplateRow(this.Row))
+					return this.Column.DefaultCellValue ?? System.DBNull.Value;
 				if (this.Column.Property == null || this.Row.ListObject == null)
 					return this.unboundValue;
 				return this.Column.Property.GetValue(this.Row.ListObject);
 			}
 			set
 			{
+				if (!object.Equals(this.Value, value))
+					UltraGridRow.FilterInputVersion++;
 				if (this.Column.Property == null || this.Row.ListObject == null)
 				{
 					this.unboundValue = value;

@@ -45,8 +45,35 @@ namespace Infragistics.Win.UltraWinGrid
 			UltraGridCell cell = this.Cell;
 			if (cell == null || this.editor.Text == cell.Text)
 				return;
+			cell.Value = this.ConvertText(cell);
+		}
+
+		private object ConvertText(UltraGridCell cell)
+		{
 			Type type = cell.Column.DataType;
-			cell.Value = type == null || type == typeof(string) || type == typeof(object) ? this.editor.Text : TypeDescriptor.GetConverter(type).ConvertFromString(this.editor.Text);
+			return type == null || type == typeof(string) || type == typeof(object) ? this.editor.Text : TypeDescriptor.GetConverter(type).ConvertFromString(this.editor.Text);
+		}
+
+		/// <summary>Whether an edited text converts to the column's type; where it doesn't, the grid reports a data error (its own message unless its Error handler cancels).</summary>
+		internal bool CanSaveToCell()
+		{
+			UltraGridCell cell = this.Cell;
+			if (cell == null || this.editor.Text == cell.Text)
+				return true;
+			try
+			{
+				this.ConvertText(cell);
+				return true;
+			}
+			catch (Exception exception)
+			{
+				if (!(exception is FormatException || exception is ArgumentException || exception.InnerException is FormatException || exception.InnerException is OverflowException))
+					throw;
+				if (cell.Row.Grid != null)
+					cell.Row.Grid.OnDataError(exception);
+				this.editor.Focus();
+				return false;
+			}
 		}
 	}
 }

@@ -73,20 +73,38 @@ namespace Infragistics.Win.UltraWinGrid
 		public bool HiddenWhenParentGroupCollapsed { get; set; } = true;
 		public bool LockedWidth { get; set; }
 		private int width = 100;
-		/// <summary>The column's width; once set (by code, the designer or an auto-resize) the grid draws the column at it.</summary>
+		/// <summary>
+		/// The column's width: once set (by code, the designer, an auto-resize or a drag) the grid draws the column at it; until then
+		/// the width the grid last showed it at. Setting it keeps the band's other shown columns at the widths they showed, unless the
+		/// layout auto-fits its columns.
+		/// </summary>
 		public int Width
 		{
-			get { return this.width; }
-			set { this.width = value; this.WidthSet = true; }
+			get { return this.WidthSet || this.ShownWidth <= 0 ? this.width : this.ShownWidth; }
+			set
+			{
+				if (this.Band != null && !(this.Band.Layout != null && this.Band.Layout.AutoFitStyle == AutoFitStyle.ResizeAllColumns))
+					foreach (UltraGridColumn other in this.Band.Columns)
+						if (other != this && !other.WidthSet && other.ShownWidth > 0 && !other.Hidden)
+						{
+							other.width = other.ShownWidth;
+							other.WidthSet = true;
+						}
+				this.width = value;
+				this.WidthSet = true;
+			}
 		}
 		internal bool WidthSet { get; private set; }
+		/// <summary>The width the grid last laid the column out at while its width was unset (0: not yet laid out).</summary>
+		internal int ShownWidth { get; set; }
 		public int MinWidth { get; set; }
 		public int MaxWidth { get; set; }
 		/// <summary>Puts the width back to its default.</summary>
 		public void ResetWidth()
 		{
-			this.Width = 100;
+			this.width = 100;
 			this.WidthSet = false;
+			this.ShownWidth = 0;
 		}
 		public System.ComponentModel.Component EditorComponent { get; set; }
 
@@ -109,7 +127,18 @@ namespace Infragistics.Win.UltraWinGrid
 		public FilterOperandStyle FilterOperandStyle { get; set; }
 		public Appearance CellButtonAppearance { get; set; } = new Appearance();
 		public ButtonDisplayStyle ButtonDisplayStyle { get; set; }
-		public SortIndicator SortIndicator { get; set; }
+		/// <summary>Ascending or Descending puts the column among its band's sorted columns (the rows sort by it), None takes it out.</summary>
+		public SortIndicator SortIndicator
+		{
+			get { return this.sortIndicator; }
+			set
+			{
+				this.sortIndicator = value;
+				if (this.Band != null)
+					this.Band.SortedColumns.Follow(this);
+			}
+		}
+		private SortIndicator sortIndicator;
 		public bool IsGroupByColumn { get; set; }
 		/// <summary>How the column's group-by rows group; a change groups the shown rows again.</summary>
 		public GroupByMode GroupByMode
@@ -169,7 +198,18 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The spell checker checking the column's cells (null for none).</summary>
 		public Infragistics.Win.UltraWinSpellChecker.UltraSpellChecker SpellChecker { get; set; }
 		public AllowRowSummaries AllowRowSummaries { get; set; }
-		public IValueAppearance ValueBasedAppearance { get; set; }
+		/// <summary>The appearances the column's cells take by their values; the grid draws them again when it is set.</summary>
+		public IValueAppearance ValueBasedAppearance
+		{
+			get { return this.valueBasedAppearance; }
+			set
+			{
+				this.valueBasedAppearance = value;
+				if (this.Band != null && this.Band.Layout != null && this.Band.Layout.Grid != null)
+					this.Band.Layout.Grid.Invalidate();
+			}
+		}
+		private IValueAppearance valueBasedAppearance;
 		public string NullText { get; set; }
 
 		/// <summary>The value a new row's cell starts with.</summary>

@@ -365,7 +365,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public Appearance NoDataSourceMessageAppearance { get; set; } = new Appearance();
 		public DefaultableBoolean NoDataSourceMessageEnabled { get; set; }
 		public string NoDataSourceMessageText { get; set; }
-		public AddNewBox AddNewBox { get; } = new AddNewBox();
+		public AddNewBox AddNewBox { get { return this.addNewBox ?? (this.addNewBox = new AddNewBox { Layout = this }); } }
+		private AddNewBox addNewBox;
 		public ColScrollRegionsCollection ColScrollRegions { get { return this.colScrollRegions ?? (this.colScrollRegions = new ColScrollRegionsCollection(this.Grid != null ? this.Grid.ActiveColScrollRegion : new ColScrollRegion())); } }
 		private ColScrollRegionsCollection colScrollRegions;
 		/// <summary>Takes the settings of the layout's Override (each settable value) from the other layout.</summary>

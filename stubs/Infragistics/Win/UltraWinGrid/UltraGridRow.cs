@@ -128,9 +128,15 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
-		/// <summary>Commits the row's changes to its list object and raises the grid's AfterRowUpdate.</summary>
+		/// <summary>Commits the row's changes to its list object and raises the grid's AfterRowUpdate; a row added from the add row takes its place among the rows.</summary>
 		public bool Update()
 		{
+			if (this.ParentCollection != null && this.ParentCollection.AddRow == this)
+			{
+				this.ParentCollection.AddRow = null;
+				if (this.Grid != null)
+					this.Grid.Invalidate();
+			}
 			System.ComponentModel.IEditableObject editable = this.ListObject as System.ComponentModel.IEditableObject;
 			if (editable != null)
 				editable.EndEdit();
@@ -138,10 +144,10 @@ namespace Infragistics.Win.UltraWinGrid
 			return true;
 		}
 
-		/// <summary>The add row the grid shows for a new row (a row of no list object), whose cells nothing has changed (the stand-in keeps no edits on it).</summary>
+		/// <summary>The add row the grid shows for a new row (a row of no list object), or the row added from it that no cell edit has changed yet.</summary>
 		public bool IsUnmodifiedTemplateAddRow
 		{
-			get { return this.ListObject == null; }
+			get { return this.ListObject == null || (this.ParentCollection != null && this.ParentCollection.AddRow == this && !this.HasPendingUpdate); }
 		}
 
 		/// <summary>Shows the band's row edit template for the row, unless a BeforeRowEditTemplateDisplayed handler cancels; false when there is no template or it was cancelled.</summary>
@@ -150,6 +156,13 @@ namespace Infragistics.Win.UltraWinGrid
 			UltraGridRowEditTemplate template = this.Band.RowEditTemplate;
 			if (template == null || this.Grid == null)
 				return false;
+			// The template takes over from a cell being edited; on the template add row it edits the row that the edit, or a new item of the list, gives.
+			this.Grid.EndCellEdit(true);
+			if (UltraGrid.IsTemplateRow(this))
+			{
+				UltraGridRow added = this.ParentCollection.AddRow ?? this.Grid.AddRowFromTemplate(this);
+				return added != null && added.ShowEditTemplate();
+			}
 			this.Grid.ActiveRow = this;
 			template.Row = this;
 			if (this.Grid.OnBeforeRowEditTemplateDisplayed(template))
@@ -173,6 +186,8 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Drops the row's uncommitted changes of its list object.</summary>
 		public void CancelUpdate()
 		{
+			if (this.ParentCollection != null && this.ParentCollection.AddRow == this)
+				this.ParentCollection.AddRow = null;
 			System.ComponentModel.IEditableObject editable = this.ListObject as System.ComponentModel.IEditableObject;
 			if (editable != null)
 				editable.CancelEdit();
@@ -263,8 +278,27 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Whether the column filters that apply to its rows (the band's, or its sibling rows' own) leave the row out (a data row only).</summary>
 		internal bool IsFilteredOut
 		{
-			get { return this.ListObject != null && this.ParentCollection != null && !(this.Grid != null ? this.Grid.ColumnFiltersOf(this.ParentCollection) : this.Band.ColumnFilters).MeetsCriteria(this); }
+			get
+			{
+				if (this.ListObject == null || this.ParentCollection == null)
+					return false;
+				ColumnFiltersCollection filters = this.Grid != null ? this.Grid.ColumnFiltersOf(this.ParentCollection) : this.Band.ColumnFilters;
+				// The filters are evaluated again only after a filter or the data they read changed, not on each paint or mouse-down.
+				if (this.filterVersion != FilterInputVersion || this.filteredBy != filters)
+				{
+					this.filteredOut = !filters.MeetsCriteria(this);
+					this.filterVersion = FilterInputVersion;
+					this.filteredBy = filters;
+				}
+				return this.filteredOut;
+			}
 		}
+
+		/// <summary>Raised where a filter condition or the data the filters read changes; a row's IsFilteredOut is kept until then.</summary>
+		internal static int FilterInputVersion;
+		private int filterVersion = -1;
+		private ColumnFiltersCollection filteredBy;
+		private bool filteredOut;
 
 		/// <summary>The number of rows above this one in the parent chain (0 for a top row).</summary>
 		internal int OverallHierarchyLevel

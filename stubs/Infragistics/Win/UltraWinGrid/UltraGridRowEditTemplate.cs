@@ -45,11 +45,16 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The grid that showed the template (ShowEditTemplate of one of its rows).</summary>
 		internal UltraGrid Grid { get; set; }
 
-		/// <summary>Hides the template; with saveChanges the row's edits are written to the data source, else dropped. A template a grid showed
+		/// <summary>Hides the template; with saveChanges the row's edits are written to the data source (unless a cell refuses its text), else dropped. A template a grid showed
 		/// raises the grid's BeforeRowEditTemplateClosed first (forced when the edits are dropped; a cancel keeps an unforced one open) and AfterRowEditTemplateClosed after.</summary>
 		public void Close(bool saveChanges)
 		{
 			UltraGrid grid = this.Grid;
+			// A text a cell's type refuses keeps the template open with the grid's data error.
+			if (saveChanges && this.Row != null)
+				foreach (UltraGridCellProxy proxy in Proxies(this))
+					if (!proxy.CanSaveToCell())
+						return;
 			if (grid != null && grid.OnBeforeRowEditTemplateClosed(this, !saveChanges))
 				return;
 			if (this.Row != null)

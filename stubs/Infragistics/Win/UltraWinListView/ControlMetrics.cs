@@ -19,15 +19,21 @@ namespace Infragistics.Win.UltraWinListView
 		{
 		}
 
-		/// <summary>The height of the Details view's column header area.</summary>
-		public int ColumnHeaderHeight { get; set; } = 20;
+		private int columnHeaderHeight = 20;
+
+		/// <summary>The height of the Details view's column header area (half as high again under touch metrics).</summary>
+		public int ColumnHeaderHeight
+		{
+			get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this.ListView, this.columnHeaderHeight); }
+			set { this.columnHeaderHeight = value; }
+		}
 
 		/// <summary>The width of the filler header after the last column.</summary>
 		public int DummyColumnHeaderWidth { get; set; }
 
 		public Size ItemViewableAreaSize
 		{
-			get { return this.itemViewableAreaSize ?? this.ListView.ClientSize; }
+			get { return this.itemViewableAreaSize ?? this.ListView.ElementsRectangle.Size; }
 			set { this.itemViewableAreaSize = value; }
 		}
 

@@ -8,7 +8,7 @@ namespace Infragistics.Win.UltraWinListView
 	{
 		internal const bool defaultAllowColumnMoving = true;
 		internal const bool defaultAllowColumnSizing = true;
-		internal const bool defaultAllowColumnSorting = false;
+		internal const bool defaultAllowColumnSorting = true;
 		internal const bool defaultColumnsShowSortIndicators = true;
 		internal const bool defaultSubItemColumnsVisibleByDefault = true;
 
@@ -21,14 +21,24 @@ namespace Infragistics.Win.UltraWinListView
 		public string NullText { get; set; } = string.Empty;
 		public SubItemTipStyle SubItemTipStyle { get; set; }
 		public ColumnAutoSizeMode ColumnAutoSizeMode { get; set; }
-		public AutoFitColumns AutoFitColumns { get; set; }
+		private AutoFitColumns autoFitColumns;
+
+		/// <summary>Whether the columns are sized to fill the view's width; a change raises Changed (the list view draws again).</summary>
+		public AutoFitColumns AutoFitColumns
+		{
+			get { return this.autoFitColumns; }
+			set { this.autoFitColumns = value; this.OnChanged(); }
+		}
 		public HeaderStyle ColumnHeaderStyle { get; set; }
 		public ImageList ColumnHeaderImageList { get; set; }
 		public Size ColumnHeaderImageSize { get; set; } = new Size(16, 16);
 		public UIElementBorderStyle ColumnHeaderBorderStyle { get; set; }
 
-		/// <summary>Whether the columns are sized to fill the width (kept as set).</summary>
-		internal bool AutoFitColumnsResolved { get; set; }
+		/// <summary>Whether the columns are sized to fill the width (AutoFitColumns is ResizeAllColumns).</summary>
+		internal bool AutoFitColumnsResolved
+		{
+			get { return this.AutoFitColumns == AutoFitColumns.ResizeAllColumns; }
+		}
 
 		internal UIElementBorderStyle ColumnHeaderBorderStyleResolved
 		{

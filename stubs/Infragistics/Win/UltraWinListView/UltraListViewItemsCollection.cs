@@ -51,6 +51,8 @@ namespace Infragistics.Win.UltraWinListView
 			this.items.Clear();
 			if (this.control != null)
 			{
+				// A list filled anew shows from its top.
+				this.control.ScrollManager.ScrollPosition = System.Drawing.Point.Empty;
 				this.control.SelectedItems.Clear();
 				this.control.Invalidate();
 			}

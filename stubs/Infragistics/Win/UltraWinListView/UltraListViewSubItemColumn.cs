@@ -14,8 +14,21 @@ namespace Infragistics.Win.UltraWinListView
 		}
 
 		public SubItemTipStyle SubItemTipStyle { get; set; }
-		public DefaultableBoolean VisibleInDetailsView { get; set; }
-		public DefaultableBoolean VisibleInTilesView { get; set; }
+		private DefaultableBoolean visibleInDetailsView, visibleInTilesView;
+
+		/// <summary>Whether the Details view shows the column (Default: as SubItemColumnsVisibleByDefault says); the list view draws again on a change.</summary>
+		public DefaultableBoolean VisibleInDetailsView
+		{
+			get { return this.visibleInDetailsView; }
+			set { this.visibleInDetailsView = value; if (this.Control != null) this.Control.Invalidate(); }
+		}
+
+		/// <summary>Whether the Tiles view shows the column's sub-items; the list view draws again on a change.</summary>
+		public DefaultableBoolean VisibleInTilesView
+		{
+			get { return this.visibleInTilesView; }
+			set { this.visibleInTilesView = value; if (this.Control != null) this.Control.Invalidate(); }
+		}
 		public DefaultableBoolean VisibleInToolTip { get; set; }
 		public int VisiblePositionInTilesView { get; set; }
 

@@ -24,5 +24,12 @@ namespace Infragistics.Win.UltraWinListView
 		}
 
 		internal event System.EventHandler Changed;
+
+		/// <summary>Raises Changed (a setting that changes the view's look).</summary>
+		internal void OnChanged()
+		{
+			if (this.Changed != null)
+				this.Changed(this, System.EventArgs.Empty);
+		}
 	}
 }

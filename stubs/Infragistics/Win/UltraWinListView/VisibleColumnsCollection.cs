@@ -28,10 +28,25 @@ namespace Infragistics.Win.UltraWinListView
 			return this.columns.IndexOf(column);
 		}
 
-		/// <summary>The resolved width of each column.</summary>
+		/// <summary>The resolved width of each column; where the Details view auto-fits its columns, scaled so that together they fill its width.</summary>
 		internal List<int> ColumnWidths
 		{
-			get { return this.columns.ConvertAll(c => c.SettingsResolved.Width); }
+			get
+			{
+				List<int> widths = this.columns.ConvertAll(c => c.SettingsResolved.Width);
+				UltraListView listView = this.columns.Count > 0 ? this.columns[0].Control : null;
+				if (listView == null || listView.View != UltraListViewStyle.Details || !listView.ViewSettingsDetails.AutoFitColumnsResolved)
+					return widths;
+				int total = 0, fill = listView.ElementsRectangle.Width, left = fill;
+				widths.ForEach(width => total += width);
+				for (int i = 0; i < widths.Count && total > 0; i++)
+				{
+					int width = i == widths.Count - 1 ? left : (int)((long)widths[i] * fill / total);
+					widths[i] = System.Math.Max(ControlMetrics.minimumColumnWidth, width);
+					left -= widths[i];
+				}
+				return widths;
+			}
 		}
 
 		public IEnumerator<UltraListViewColumnBase> GetEnumerator()

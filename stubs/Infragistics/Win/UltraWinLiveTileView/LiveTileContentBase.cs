@@ -64,6 +64,19 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			return this.textFields[index] ?? (this.textFields[index] = this.CreateTextField(index));
 		}
 
+		/// <summary>The texts set on the template's text fields, the heading and block texts first.</summary>
+		internal System.Collections.Generic.List<string> GetTemplateTexts()
+		{
+			System.Collections.Generic.List<string> texts = new System.Collections.Generic.List<string>();
+			if (this.textFields == null)
+				return texts;
+			foreach (bool headings in new bool[] { true, false })
+				foreach (LiveTileTemplateText field in this.textFields)
+					if (field != null && !string.IsNullOrEmpty(field.Text) && (field.TextSize == TileTemplateTextSize.Heading || field.TextSize == TileTemplateTextSize.Block) == headings)
+						texts.Add(field.Text);
+			return texts;
+		}
+
 		/// <summary>True once the field was used; Reset drops it so it is made again with its defaults.</summary>
 		protected bool ShouldSerializeImageField(int index)
 		{

@@ -36,6 +36,8 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			{
 				this.VerifyCurrentSizeValue(value);
 				this.currentSize = value;
+				if (this.Control != null)
+					this.Control.Invalidate();
 			}
 		}
 

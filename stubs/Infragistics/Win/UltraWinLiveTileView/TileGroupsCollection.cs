@@ -47,10 +47,19 @@ namespace Infragistics.Win.UltraWinLiveTileView
 				this.Remove(group);
 		}
 
+		// Each change repaints the view, so an added or removed group shows at once.
 		protected override void InsertItem(int index, TileGroup item)
 		{
 			item.Collection = this;
 			base.InsertItem(index, item);
+			this.Control.OnItemAdded(item);
+		}
+
+		protected override void RemoveItem(int index)
+		{
+			this[index].Collection = null;
+			base.RemoveItem(index);
+			this.Control.Invalidate();
 		}
 
 		protected override void ClearItems()
@@ -58,6 +67,7 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			foreach (TileGroup group in this)
 				group.Collection = null;
 			base.ClearItems();
+			this.Control.Invalidate();
 		}
 	}
 }

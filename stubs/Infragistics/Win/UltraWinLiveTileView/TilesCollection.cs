@@ -55,10 +55,31 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			return tile;
 		}
 
+		// Each change repaints the group's view, so an added or removed tile shows at once.
 		protected override void InsertItem(int index, TileBase item)
 		{
 			item.Group = this.group;
 			base.InsertItem(index, item);
+			if (this.group.Control != null)
+				this.group.Control.OnItemAdded(item);
+		}
+
+		protected override void RemoveItem(int index)
+		{
+			base.RemoveItem(index);
+			this.Repaint();
+		}
+
+		protected override void ClearItems()
+		{
+			base.ClearItems();
+			this.Repaint();
+		}
+
+		private void Repaint()
+		{
+			if (this.group.Control != null)
+				this.group.Control.Invalidate();
 		}
 	}
 }

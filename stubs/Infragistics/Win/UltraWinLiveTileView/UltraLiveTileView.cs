@@ -1,9 +1,10 @@
-// Stand-in for the vendor control library (not its code): a control that shows tiles in captioned groups (drawn plainly: group captions and tile boxes with their text; a click raises TileClick; a right click selects a tile and shows its application bar).
+// Stand-in for the vendor control library (not its code): a control that shows tiles in captioned groups (drawn plainly: group captions and tile boxes of their size and colour with their text; a click raises TileClick; a right click selects a tile and shows its application bar; the zoom button collapses and expands the view).
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
 using System.Globalization;
+using System.Linq;
 using System.Windows.Forms;
 using Infragistics.Shared;
 
@@ -83,7 +84,18 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			get { return this.selectedTiles; }
 		}
 
-		public ResolutionScale ResolutionScale { get; set; } = ResolutionScale.Scale100Percent;
+		private ResolutionScale resolutionScale = ResolutionScale.Scale100Percent;
+
+		/// <summary>The display scale the tiles are sized for (Metrics of that scale); a change repaints them.</summary>
+		public ResolutionScale ResolutionScale
+		{
+			get { return this.resolutionScale; }
+			set
+			{
+				this.resolutionScale = value;
+				this.Invalidate();
+			}
+		}
 		private bool expanded = true;
 
 		/// <summary>Whether the tiles show expanded (else the collapsed overview); a change raises ExpandedStateChanging, which can cancel it, then ExpandedStateChanged.</summary>
@@ -185,26 +197,57 @@ namespace Infragistics.Win.UltraWinLiveTileView
 				this.GroupEnteringEditMode(this, e);
 		}
 
-		// Plain drawing: each group's caption on a line, then its tiles as boxes of one fixed size
-		// (title and further text lines) flowing left to right; the mouse wheel scrolls.
+		// Plain drawing: each group's caption on a line, then its tiles as boxes of their size (Metrics of the
+		// resolution scale) flowing left to right (title and further text lines); the mouse wheel scrolls.
 		private const int TilePadding = 8;
 		private int scrollOffset;
 
-		private int TileWidth
+		/// <summary>The size of a tile of the size at the current resolution scale (small tiles, spaced, make up the others).</summary>
+		internal Size GetTileSize(TileSize size)
 		{
-			get { return 16 * this.Font.Height; }
-		}
-
-		private int TileHeight
-		{
-			get { return 5 * this.Font.Height + TilePadding; }
+			ResolutionDependentMetrics metrics = this.Metrics[this.ResolutionScale];
+			if (!this.expanded)
+			{
+				// The collapsed overview: the collapsed metrics' small squares make up the other sizes.
+				switch (size)
+				{
+					case TileSize.Small:
+					case TileSize.OneByOne:
+						return new Size(this.Metrics.TileSizeSmallCollapsed, this.Metrics.TileSizeSmallCollapsed);
+					case TileSize.Wide:
+					case TileSize.FourByTwo:
+						return this.Metrics.TileSizeWideCollapsed;
+					case TileSize.Large:
+						return this.Metrics.TileSizeLargeCollapsed;
+					case TileSize.FourByOne:
+						return new Size(this.Metrics.TileSizeWideCollapsed.Width, this.Metrics.TileSizeSmallCollapsed);
+					default:
+						return this.Metrics.TileSizeMediumCollapsed;
+				}
+			}
+			switch (size)
+			{
+				case TileSize.Small:
+				case TileSize.OneByOne:
+					return new Size(metrics.TileSizeSmall, metrics.TileSizeSmall);
+				case TileSize.Wide:
+				case TileSize.FourByTwo:
+					return metrics.TileSizeWide;
+				case TileSize.Large:
+					return metrics.TileSizeLarge;
+				case TileSize.FourByOne:
+					return new Size(metrics.TileSizeWide.Width, metrics.TileSizeSmall);
+				default:
+					return metrics.TileSizeMedium;
+			}
 		}
 
 		/// <summary>The bounds of each group caption (key TileGroup) and tile (key TileBase) in client coordinates.</summary>
 		private List<KeyValuePair<object, Rectangle>> GetItemBounds(out int contentHeight)
 		{
 			List<KeyValuePair<object, Rectangle>> items = new List<KeyValuePair<object, Rectangle>>();
-			int width = Math.Max(this.ClientSize.Width - 2 * TilePadding, this.TileWidth);
+			int spacing = this.expanded ? this.Metrics[this.ResolutionScale].TileSpacing : this.Metrics.TileSpacingCollapsed;
+			int width = Math.Max(this.ClientSize.Width - 2 * TilePadding - (this.scrollBar != null && this.scrollBar.Visible ? this.scrollBar.Width : 0), 1);
 			int y = TilePadding - this.scrollOffset;
 			foreach (TileGroup group in this.Groups)
 			{
@@ -212,18 +255,22 @@ namespace Infragistics.Win.UltraWinLiveTileView
 				items.Add(new KeyValuePair<object, Rectangle>(group, new Rectangle(TilePadding, y, width, captionHeight)));
 				y += captionHeight;
 				int x = TilePadding;
+				int rowHeight = 0;
 				foreach (TileBase tile in group.Tiles)
 				{
-					if (x > TilePadding && x + this.TileWidth > TilePadding + width)
+					Size size = this.GetTileSize(tile.CurrentSizeResolved);
+					if (x > TilePadding && x + size.Width > TilePadding + width)
 					{
 						x = TilePadding;
-						y += this.TileHeight + TilePadding;
+						y += rowHeight + spacing;
+						rowHeight = 0;
 					}
-					items.Add(new KeyValuePair<object, Rectangle>(tile, new Rectangle(x, y, this.TileWidth, this.TileHeight)));
-					x += this.TileWidth + TilePadding;
+					items.Add(new KeyValuePair<object, Rectangle>(tile, new Rectangle(new Point(x, y), size)));
+					x += size.Width + spacing;
+					rowHeight = Math.Max(rowHeight, size.Height);
 				}
 				if (group.Tiles.Count > 0)
-					y += this.TileHeight + TilePadding;
+					y += rowHeight + spacing;
 				y += TilePadding;
 			}
 			contentHeight = y + this.scrollOffset;
@@ -236,31 +283,39 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			return items;
 		}
 
-		/// <summary>The texts a tile shows: a static tile's text, else the text elements of a live tile's first frame (its size's frames first); the key when there are none.</summary>
+		/// <summary>The content a live tile shows: the first frame of its size's frames, else of the first of the large, wide and medium frames that has content.</summary>
+		private static LiveTileContentBase GetTileContent(TileBase tile)
+		{
+			LiveTile liveTile = tile as LiveTile;
+			if (liveTile == null)
+				return null;
+			LiveTileView view = liveTile.DefaultView;
+			foreach (IFramesCollection frames in new IFramesCollection[] { view.CurrentFrames, view.LargeFrames, view.WideFrames, view.MediumFrames })
+			{
+				LiveTileContentBase content = frames != null ? frames.GetContent(0) : null;
+				if (content != null && (content.Elements.Count > 0 || content.GetTemplateTexts().Count > 0))
+					return content;
+			}
+			return null;
+		}
+
+		/// <summary>The texts a tile shows: a static tile's text, else the text elements or template texts of a live tile's content; the key when there are none.</summary>
 		private static List<string> GetTileTexts(TileBase tile)
 		{
 			List<string> texts = new List<string>();
 			StaticTile staticTile = tile as StaticTile;
 			if (staticTile != null && !string.IsNullOrEmpty(staticTile.DefaultView.Text))
 				texts.Add(staticTile.DefaultView.Text);
-			LiveTile liveTile = tile as LiveTile;
-			if (liveTile != null)
+			LiveTileContentBase content = GetTileContent(tile);
+			if (content != null)
 			{
-				LiveTileView view = liveTile.DefaultView;
-				foreach (IFramesCollection frames in new IFramesCollection[] { view.CurrentFrames, view.LargeFrames, view.WideFrames, view.MediumFrames })
+				foreach (LiveTileContentElementBase element in content.Elements)
 				{
-					LiveTileContentBase content = frames != null ? frames.GetContent(0) : null;
-					if (content == null)
-						continue;
-					foreach (LiveTileContentElementBase element in content.Elements)
-					{
-						LiveTileContentTextElement textElement = element as LiveTileContentTextElement;
-						if (textElement != null && !string.IsNullOrEmpty(textElement.Text))
-							texts.Add(textElement.Text);
-					}
-					if (texts.Count > 0)
-						break;
+					LiveTileContentTextElement textElement = element as LiveTileContentTextElement;
+					if (textElement != null && !string.IsNullOrEmpty(textElement.Text))
+						texts.Add(textElement.Text);
 				}
+				texts.AddRange(content.GetTemplateTexts());
 			}
 			if (texts.Count == 0)
 				texts.Add(tile.Key ?? string.Empty);
@@ -298,6 +353,13 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			return this.GetItemBounds(out contentHeight).FindAll(item => item.Key is TileBase);
 		}
 
+		/// <summary>Whether a group caption or tile is at the point.</summary>
+		private bool GetItemBoundsAt(Point point)
+		{
+			int contentHeight;
+			return this.GetItemBounds(out contentHeight).Exists(item => item.Value.Contains(point));
+		}
+
 		/// <summary>The tile at the point, or null.</summary>
 		private TileBase GetTileFromPoint(Point point)
 		{
@@ -310,13 +372,31 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			return null;
 		}
 
+		/// <summary>The first colour set: a tile's, its content's, else the window colour.</summary>
+		private static Color GetTileBackColor(TileBase tile, LiveTileContentBase content)
+		{
+			foreach (Color color in new Color[] { tile.Appearance.Normal.BackColor, content != null ? content.Appearance.Normal.BackColor : Color.Empty })
+				if (!color.IsEmpty && color.A > 0)
+					return color;
+			return SystemColors.Window;
+		}
+
+		/// <summary>Draws the tiles on the view's back colour (its Appearance's, where set): each tile in its back colour with
+		/// its texts (light on a dark colour), custom content's text elements at their bounds scaled from the content's design
+		/// metrics; a selected tile has a thick border in its selected border colour.</summary>
 		protected override void OnPaint(PaintEventArgs e)
 		{
 			base.OnPaint(e);
-			int contentHeight;
+			Color backColor = this.Appearance != null && !this.Appearance.BackColor.IsEmpty ? this.Appearance.BackColor : this.BackColor;
+			if (backColor != this.BackColor)
+				using (SolidBrush brush = new SolidBrush(backColor))
+					e.Graphics.FillRectangle(brush, this.ClientRectangle);
+			Color captionColor = backColor.GetBrightness() < 0.5f ? Color.White : this.ForeColor;
+			int tileSizeSmall = this.Metrics[this.ResolutionScale].TileSizeSmall;
+			this.painted = true;
 			using (Font titleFont = new Font(this.Font, FontStyle.Bold))
 			{
-				foreach (KeyValuePair<object, Rectangle> item in this.GetItemBounds(out contentHeight))
+				foreach (KeyValuePair<object, Rectangle> item in this.ArrangeItems())
 				{
 					Rectangle bounds = item.Value;
 					if (bounds.Bottom < 0 || bounds.Top > this.ClientSize.Height)
@@ -324,18 +404,45 @@ namespace Infragistics.Win.UltraWinLiveTileView
 					TileGroup group = item.Key as TileGroup;
 					if (group != null)
 					{
-						TextRenderer.DrawText(e.Graphics, group.Text ?? group.Key, titleFont, bounds, this.ForeColor, TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix);
+						TextRenderer.DrawText(e.Graphics, group.Text ?? group.Key, titleFont, bounds, captionColor, TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix);
 						continue;
 					}
 					TileBase tile = (TileBase)item.Key;
-					bool selected = this.selectedTiles.Contains(tile);
-					Color textColor = selected ? SystemColors.HighlightText : SystemColors.WindowText;
-					e.Graphics.FillRectangle(selected ? SystemBrushes.Highlight : SystemBrushes.Window, bounds);
-					e.Graphics.DrawRectangle(SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
+					LiveTileContentBase content = GetTileContent(tile);
+					Color fill = GetTileBackColor(tile, content);
+					Color textColor = fill.GetBrightness() < 0.5f ? Color.White : SystemColors.WindowText;
+					using (SolidBrush brush = new SolidBrush(fill))
+						e.Graphics.FillRectangle(brush, bounds);
+					if (this.selectedTiles.Contains(tile))
+					{
+						Color selectedColor = tile.Appearance.Selected.BorderColor.IsEmpty ? SystemColors.Highlight : tile.Appearance.Selected.BorderColor;
+						using (Pen pen = new Pen(selectedColor, 4))
+							e.Graphics.DrawRectangle(pen, bounds.X + 2, bounds.Y + 2, bounds.Width - 4, bounds.Height - 4);
+					}
+					else
+						e.Graphics.DrawRectangle(SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
+					if (!this.expanded)
+						continue;
+					if (content != null && content.Elements.Count > 0 && !content.Elements.Any(element => element.Bounds.IsEmpty))
+					{
+						float scale = content.DesignMetrics.TileSizeSmall > 0 ? (float)tileSizeSmall / content.DesignMetrics.TileSizeSmall : 1f;
+						foreach (LiveTileContentElementBase element in content.Elements)
+						{
+							LiveTileContentTextElement textElement = element as LiveTileContentTextElement;
+							if (textElement == null || string.IsNullOrEmpty(textElement.Text))
+								continue;
+							Rectangle elementBounds = Rectangle.Intersect(bounds, new Rectangle(bounds.X + (int)(element.Bounds.X * scale), bounds.Y + (int)(element.Bounds.Y * scale), (int)(element.Bounds.Width * scale), (int)(element.Bounds.Height * scale)));
+							float points = textElement.Appearance.FontData.SizeInPoints;
+							using (Font font = new Font(this.Font.FontFamily, points > 0 ? points * scale : this.Font.SizeInPoints))
+								TextRenderer.DrawText(e.Graphics, textElement.Text, font, elementBounds, textColor, TextFormatFlags.Left | TextFormatFlags.WordBreak | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix);
+						}
+						continue;
+					}
 					List<string> texts = GetTileTexts(tile);
 					Rectangle textBounds = Rectangle.Inflate(bounds, -TilePadding / 2, -TilePadding / 2);
-					Rectangle titleBounds = new Rectangle(textBounds.X, textBounds.Y, textBounds.Width, this.Font.Height + 2);
-					TextRenderer.DrawText(e.Graphics, texts[0], titleFont, titleBounds, textColor, TextFormatFlags.Left | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix);
+					// A tile's only text wraps over the tile.
+					Rectangle titleBounds = new Rectangle(textBounds.X, textBounds.Y, textBounds.Width, texts.Count == 1 ? textBounds.Height : this.Font.Height + 2);
+					TextRenderer.DrawText(e.Graphics, texts[0], titleFont, titleBounds, textColor, TextFormatFlags.Left | TextFormatFlags.WordBreak | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix);
 					if (texts.Count > 1)
 					{
 						Rectangle detailBounds = Rectangle.FromLTRB(textBounds.Left, titleBounds.Bottom + 2, textBounds.Right, textBounds.Bottom);
@@ -343,6 +450,9 @@ namespace Infragistics.Win.UltraWinLiveTileView
 					}
 				}
 			}
+			Rectangle zoom = this.ZoomButtonBounds;
+			ControlPaint.DrawButton(e.Graphics, zoom, ButtonState.Normal);
+			TextRenderer.DrawText(e.Graphics, this.expanded ? "-" : "+", this.Font, zoom, SystemColors.ControlText, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.NoPadding);
 		}
 
 		protected override void OnMouseDown(MouseEventArgs e)
@@ -351,12 +461,29 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			base.OnMouseDown(e);
 		}
 
+		/// <summary>The zoom button at the bottom right corner: "-" collapses the view to its overview, "+" expands it.</summary>
+		private Rectangle ZoomButtonBounds
+		{
+			get
+			{
+				int right = this.ClientSize.Width - (this.scrollBar != null && this.scrollBar.Visible ? this.scrollBar.Width : 0);
+				int bottom = this.ClientSize.Height - (this.applicationBarPanel != null ? this.applicationBarPanel.Height : 0);
+				return new Rectangle(right - 22, bottom - 22, 20, 20);
+			}
+		}
+
 		/// <summary>A left click on a tile raises TileClick for it; a right click selects or deselects it (only it, with
 		/// TileSelection OnlyOne; none when Disabled), raises TileSelectionChanged and shows the application bar for the
 		/// selected tile.</summary>
 		protected override void OnMouseClick(MouseEventArgs e)
 		{
 			base.OnMouseClick(e);
+			// The zoom button toggles the overview; in the overview a click on a group or tile expands the view again.
+			if (e.Button == MouseButtons.Left && (this.ZoomButtonBounds.Contains(e.Location) || !this.expanded && this.GetItemBoundsAt(e.Location)))
+			{
+				this.Expanded = !this.expanded;
+				return;
+			}
 			if (e.Button == MouseButtons.Right)
 			{
 				// A right click on a tile selects it or takes it out of the selection.
@@ -414,6 +541,7 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			}
 			this.Controls.Add(bar);
 			this.applicationBarPanel = bar;
+			this.Invalidate();
 		}
 
 		protected override void OnMouseWheel(MouseEventArgs e)
@@ -423,6 +551,57 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			this.scrollOffset = Math.Max(0, this.scrollOffset - Math.Sign(e.Delta) * 3 * this.Font.Height);
 			this.GetItemBounds(out contentHeight);
 			this.Invalidate();
+		}
+
+		private VScrollBar scrollBar;
+		private bool painted;
+		private object revealItem;
+
+		/// <summary>A group or tile added once the view has shown is scrolled into view at the next paint.</summary>
+		internal void OnItemAdded(object item)
+		{
+			if (this.painted)
+				this.revealItem = item;
+			this.Invalidate();
+		}
+
+		/// <summary>The items' bounds after scrolling an added item into view; shows the vertical scroll bar while the
+		/// groups are taller than the view.</summary>
+		private List<KeyValuePair<object, Rectangle>> ArrangeItems()
+		{
+			int contentHeight;
+			List<KeyValuePair<object, Rectangle>> items = this.GetItemBounds(out contentHeight);
+			bool show = contentHeight > this.ClientSize.Height;
+			if (show && this.scrollBar == null)
+			{
+				this.scrollBar = new VScrollBar { Dock = DockStyle.Right, Visible = false };
+				this.scrollBar.Scroll += (sender, e) =>
+				{
+					this.scrollOffset = e.NewValue;
+					this.Invalidate();
+				};
+				this.Controls.Add(this.scrollBar);
+			}
+			if (this.scrollBar != null && this.scrollBar.Visible != show)
+			{
+				this.scrollBar.Visible = show;
+				items = this.GetItemBounds(out contentHeight);
+			}
+			KeyValuePair<object, Rectangle> reveal = items.Find(item => item.Key == this.revealItem);
+			this.revealItem = null;
+			if (reveal.Key != null && (reveal.Value.Bottom > this.ClientSize.Height || reveal.Value.Top < 0))
+			{
+				this.scrollOffset = Math.Max(0, this.scrollOffset + (reveal.Value.Top < 0 ? reveal.Value.Top : reveal.Value.Bottom - this.ClientSize.Height) + Math.Sign(reveal.Value.Top) * TilePadding);
+				items = this.GetItemBounds(out contentHeight);
+			}
+			if (show)
+			{
+				this.scrollBar.Maximum = Math.Max(0, contentHeight - 1);
+				this.scrollBar.LargeChange = Math.Max(1, this.ClientSize.Height);
+				this.scrollBar.SmallChange = 3 * this.Font.Height;
+				this.scrollBar.Value = Math.Min(this.scrollOffset, Math.Max(0, contentHeight - this.ClientSize.Height));
+			}
+			return items;
 		}
 
 		protected override void OnResize(EventArgs e)

@@ -5,7 +5,22 @@ namespace Infragistics.Win.UltraWinOfficeNavBar
 	{
 		public NavBarItemAppearances ItemAppearances { get; } = new NavBarItemAppearances();
 		public Infragistics.Win.DefaultableBoolean DisplayPeekOnHover { get; set; }
-		public ItemDisplayStyle DisplayStyle { get; set; }
+		private ItemDisplayStyle displayStyle;
+
+		/// <summary>What the items show (text, image or both); a change draws the owning bar again.</summary>
+		public ItemDisplayStyle DisplayStyle
+		{
+			get { return this.displayStyle; }
+			set
+			{
+				this.displayStyle = value;
+				if (this.Owner != null)
+					this.Owner.Invalidate();
+			}
+		}
+
+		/// <summary>The bar the settings belong to.</summary>
+		internal System.Windows.Forms.Control Owner { get; set; }
 		public Infragistics.Win.Peek.PeekLocation PeekPreferredLocation { get; set; }
 		public Infragistics.Win.Appearance PeekCaptionAppearance { get; set; } = new Infragistics.Win.Appearance();
 		public Infragistics.Win.Peek.PeekCaptionButtonsCollection PeekCaptionButtonsLeft { get; } = new Infragistics.Win.Peek.PeekCaptionButtonsCollection();

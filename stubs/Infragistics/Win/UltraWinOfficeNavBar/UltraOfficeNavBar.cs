@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): an Office-style navigation bar: its items are drawn one after another along the bar; a click selects an item, hovering one opens its peek (a popup with a caption, the caption buttons and the control the PeekOpening handler hands over).
+// Stand-in for the vendor control library (not its code): an Office-style navigation bar: its items (image and text as the display style and text placement ask) are drawn one after another along the bar, an overflow button lists those MaxVisibleItems leaves off; a click selects an item, hovering one opens its peek (a popup with a caption, the caption buttons and the control the PeekOpening handler hands over) on its preferred side.
 using System;
 using System.ComponentModel;
 using System.Drawing;
@@ -19,6 +19,7 @@ namespace Infragistics.Win.UltraWinOfficeNavBar
 		public UltraOfficeNavBar()
 		{
 			this.Items = new NavBarItemsCollection(this);
+			this.ItemSettings.Owner = this;
 			this.showTimer.Tick += (sender, e) =>
 			{
 				this.showTimer.Stop();
@@ -38,12 +39,18 @@ namespace Infragistics.Win.UltraWinOfficeNavBar
 		private NavBarStyle style;
 		public NavBarOrientation Orientation { get { return this.orientation; } set { this.orientation = value; this.Invalidate(); } }
 		private NavBarOrientation orientation;
-		public TextPlacement TextPlacement { get; set; }
-		public TextOrientation TextOrientation { get; set; }
+		public TextPlacement TextPlacement { get { return this.textPlacement; } set { this.textPlacement = value; this.Invalidate(); } }
+		private TextPlacement textPlacement;
+		public TextOrientation TextOrientation { get { return this.textOrientation; } set { this.textOrientation = value; this.Invalidate(); } }
+		private TextOrientation textOrientation;
 		public Alignment ItemAlignment { get { return this.itemAlignment; } set { this.itemAlignment = value; this.Invalidate(); } }
 		private Alignment itemAlignment;
-		public OverflowVisibility OverflowVisibility { get; set; }
-		public OverflowLocation OverflowLocation { get; set; }
+		/// <summary>Whether the overflow button shows: Always, Never, else (Auto) while MaxVisibleItems hides items.</summary>
+		public OverflowVisibility OverflowVisibility { get { return this.overflowVisibility; } set { this.overflowVisibility = value; this.Invalidate(); } }
+		private OverflowVisibility overflowVisibility;
+		/// <summary>The end of the bar the overflow button is at (Near: the start; else the far end).</summary>
+		public OverflowLocation OverflowLocation { get { return this.overflowLocation; } set { this.overflowLocation = value; this.Invalidate(); } }
+		private OverflowLocation overflowLocation;
 		/// <summary>Milliseconds the mouse rests on an item before its peek opens.</summary>
 		public int AutoShowDelay { get; set; } = 500;
 		/// <summary>Milliseconds before a peek the mouse left closes (kept; the stand-in's peek closes when it loses focus).</summary>
@@ -100,16 +107,44 @@ namespace Infragistics.Win.UltraWinOfficeNavBar
 			return shown;
 		}
 
-		/// <summary>The rectangle of each shown item: equal parts along the bar, in item order.</summary>
+		/// <summary>The visible items MaxVisibleItems leaves off the bar (listed by the overflow button).</summary>
+		private System.Collections.Generic.List<NavBarItem> OverflowItems()
+		{
+			System.Collections.Generic.List<NavBarItem> shown = this.ShownItems(), hidden = new System.Collections.Generic.List<NavBarItem>();
+			foreach (NavBarItem item in this.Items)
+				if (item.Visible && !shown.Contains(item))
+					hidden.Add(item);
+			return hidden;
+		}
+
+		private const int OverflowExtent = 24;
+
+		private bool ShowsOverflow
+		{
+			get { return this.OverflowVisibility == OverflowVisibility.Always || this.OverflowVisibility != OverflowVisibility.Never && this.OverflowItems().Count > 0; }
+		}
+
+		/// <summary>The overflow button's rectangle: at the start of the bar for OverflowLocation Near, else at its far end.</summary>
+		private Rectangle OverflowRect()
+		{
+			Size client = this.ClientSize;
+			bool near = this.OverflowLocation == OverflowLocation.Near;
+			return this.OrientationResolved == NavBarOrientation.Horizontal
+				? new Rectangle(near ? 0 : client.Width - OverflowExtent, 0, OverflowExtent, client.Height)
+				: new Rectangle(0, near ? 0 : client.Height - OverflowExtent, client.Width, OverflowExtent);
+		}
+
+		/// <summary>The rectangle of each shown item: equal parts along the bar (less the overflow button), in item order.</summary>
 		private Rectangle ItemRect(int index, int count)
 		{
 			bool horizontal = this.OrientationResolved == NavBarOrientation.Horizontal;
 			Size client = this.ClientSize;
 			int extent = 90;
-			int length = horizontal ? client.Width : client.Height;
+			int offset = this.ShowsOverflow && this.OverflowLocation == OverflowLocation.Near ? OverflowExtent : 0;
+			int length = (horizontal ? client.Width : client.Height) - (this.ShowsOverflow ? OverflowExtent : 0);
 			int start = this.ItemAlignment == Alignment.Center ? (length - extent * count) / 2
 				: this.ItemAlignment == Alignment.Far ? length - extent * count : 0;
-			start = Math.Max(0, start) + index * extent;
+			start = offset + Math.Max(0, start) + index * extent;
 			return horizontal ? new Rectangle(start, 0, extent, client.Height) : new Rectangle(0, start, client.Width, extent);
 		}
 
@@ -132,14 +167,81 @@ namespace Infragistics.Win.UltraWinOfficeNavBar
 				Rectangle rect = this.ItemRect(i, shown.Count);
 				if (item == this.selectedItem)
 					e.Graphics.FillRectangle(SystemBrushes.ControlLight, rect);
-				TextRenderer.DrawText(e.Graphics, item.Text ?? item.Key, this.Font, rect, item == this.selectedItem ? SystemColors.HotTrack : this.ForeColor,
-					TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine);
+				this.DrawItem(e.Graphics, item, rect);
 			}
+			if (this.ShowsOverflow)
+			{
+				Rectangle overflow = this.OverflowRect();
+				ControlPaint.DrawBorder3D(e.Graphics, overflow, Border3DStyle.Etched);
+				TextRenderer.DrawText(e.Graphics, "\u00bb", this.Font, overflow, this.ForeColor, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine);
+			}
+		}
+
+		/// <summary>An item's image and text, as its display style (else the bar's) and the bar's TextPlacement ask (the text turned a
+		/// quarter where TextOrientation is Vertical).</summary>
+		private void DrawItem(Graphics g, NavBarItem item, Rectangle rect)
+		{
+			Image image = (item.Settings.ItemAppearances.Appearance.Image ?? this.ItemSettings.ItemAppearances.Appearance.Image) as Image;
+			ItemDisplayStyle display = item.Settings.DisplayStyle != ItemDisplayStyle.Default ? item.Settings.DisplayStyle : this.ItemSettings.DisplayStyle;
+			TextPlacement placement = this.TextPlacementResolved;
+			bool showImage = image != null && (display == ItemDisplayStyle.Image || display == ItemDisplayStyle.ImageAndText || display == ItemDisplayStyle.Default && placement != TextPlacement.TextOnly);
+			bool showText = !showImage || display == ItemDisplayStyle.Text || display == ItemDisplayStyle.ImageAndText || display == ItemDisplayStyle.Default && placement != TextPlacement.ImageOnly;
+			Rectangle textRect = rect;
+			if (showImage)
+			{
+				Size size = image.Size;
+				Point center = new Point(rect.X + (rect.Width - size.Width) / 2, rect.Y + (rect.Height - size.Height) / 2);
+				Rectangle imageRect = new Rectangle(center, size);
+				if (showText)
+				{
+					if (placement == TextPlacement.ImageAboveText || placement == TextPlacement.TextAboveImage)
+					{
+						bool above = placement == TextPlacement.ImageAboveText;
+						imageRect.Y = above ? rect.Y + 4 : rect.Bottom - size.Height - 4;
+						textRect = above ? Rectangle.FromLTRB(rect.X, imageRect.Bottom, rect.Right, rect.Bottom) : Rectangle.FromLTRB(rect.X, rect.Y, rect.Right, imageRect.Y);
+					}
+					else
+					{
+						bool left = placement != TextPlacement.TextToLeftOfImage;
+						imageRect.X = left ? rect.X + 4 : rect.Right - size.Width - 4;
+						textRect = left ? Rectangle.FromLTRB(imageRect.Right, rect.Y, rect.Right, rect.Bottom) : Rectangle.FromLTRB(rect.X, rect.Y, imageRect.X, rect.Bottom);
+					}
+				}
+				g.DrawImage(image, imageRect);
+			}
+			if (!showText)
+				return;
+			Color color = item == this.selectedItem ? SystemColors.HotTrack : this.ForeColor;
+			TextFormatFlags flags = TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine;
+			if (this.TextOrientation != TextOrientation.Vertical)
+			{
+				TextRenderer.DrawText(g, item.Text ?? item.Key, this.Font, textRect, color, flags);
+				return;
+			}
+			System.Drawing.Drawing2D.GraphicsState state = g.Save();
+			g.TranslateTransform(textRect.Right, textRect.Top);
+			g.RotateTransform(90);
+			TextRenderer.DrawText(g, item.Text ?? item.Key, this.Font, new Rectangle(0, 0, textRect.Height, textRect.Width), color, flags);
+			g.Restore(state);
 		}
 
 		protected override void OnMouseClick(MouseEventArgs e)
 		{
 			base.OnMouseClick(e);
+			// The overflow button lists the items left off the bar; picking one selects it.
+			if (this.ShowsOverflow && this.OverflowRect().Contains(e.Location))
+			{
+				ContextMenuStrip menu = new ContextMenuStrip();
+				foreach (NavBarItem hidden in this.OverflowItems())
+				{
+					NavBarItem picked = hidden;
+					ToolStripMenuItem entry = new ToolStripMenuItem(hidden.Text ?? hidden.Key) { Checked = hidden == this.selectedItem };
+					entry.Click += (sender, args) => this.SelectedItem = picked;
+					menu.Items.Add(entry);
+				}
+				menu.Show(this, e.Location);
+				return;
+			}
 			NavBarItem item = this.ItemAt(e.Location);
 			if (item != null)
 			{
@@ -195,8 +297,16 @@ namespace Infragistics.Win.UltraWinOfficeNavBar
 			peek.Controls.Add(e.PeekContent);
 			peek.Controls.Add(caption);
 			peek.ClientSize = new Size(Math.Max(size.Width, 200), Math.Max(size.Height, 100) + caption.Height);
-			Point location = this.PointToScreen(this.ItemRect(this.ShownItems().IndexOf(item), this.ShownItems().Count).Location);
-			peek.Location = new Point(location.X, Math.Max(0, location.Y - peek.Height));
+			// The peek opens on the item's side its PeekPreferredLocation (else the bar's) names; by default above a horizontal bar's
+			// item and right of a vertical bar's.
+			Rectangle itemRect = this.RectangleToScreen(this.ItemRect(this.ShownItems().IndexOf(item), this.ShownItems().Count));
+			PeekLocation where = item.Settings.PeekPreferredLocation != PeekLocation.Default ? item.Settings.PeekPreferredLocation : this.ItemSettings.PeekPreferredLocation;
+			if (where == PeekLocation.Default)
+				where = this.OrientationResolved == NavBarOrientation.Horizontal ? PeekLocation.AboveItem : PeekLocation.RightOfItem;
+			peek.Location = where == PeekLocation.BelowItem ? new Point(itemRect.X, itemRect.Bottom)
+				: where == PeekLocation.LeftOfItem ? new Point(Math.Max(0, itemRect.X - peek.Width), itemRect.Y)
+				: where == PeekLocation.RightOfItem ? new Point(itemRect.Right, itemRect.Y)
+				: new Point(itemRect.X, Math.Max(0, itemRect.Y - peek.Height));
 			peek.Deactivate += (sender, args) => this.ClosePeek();
 
 			this.peekForm = peek;

@@ -65,8 +65,21 @@ namespace Infragistics.Win.UltraWinRadialMenu
 		private Appearance innerRingAppearance;
 		private Appearance outerRingAppearance;
 
-		/// <summary>Counts the changes of the settings.</summary>
-		public int Version { get; private set; }
+		private int version;
+
+		/// <summary>Counts the changes of the settings; each change raises Changed (the menu shows it).</summary>
+		public int Version
+		{
+			get { return this.version; }
+			private set
+			{
+				this.version = value;
+				if (this.Changed != null)
+					this.Changed(this, System.EventArgs.Empty);
+			}
+		}
+
+		internal event System.EventHandler Changed;
 
 		/// <summary>The geometry of the menu for these settings.</summary>
 		internal GraphicsPathMenuMetrics Metrics

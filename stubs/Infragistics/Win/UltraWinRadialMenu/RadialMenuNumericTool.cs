@@ -14,7 +14,24 @@ namespace Infragistics.Win.UltraWinRadialMenu
 		{
 		}
 
-		/// <summary>The number picked (kept as set).</summary>
-		public int Value { get; set; }
+		private int value;
+
+		/// <summary>The number picked: that of the numeric gauge child tool when there is one (kept as set otherwise).</summary>
+		public int Value
+		{
+			get
+			{
+				RadialMenuNumericGaugeTool gauge = this.Tools.Count > 0 ? this.Tools[0] as RadialMenuNumericGaugeTool : null;
+				return gauge != null ? gauge.Value : this.value;
+			}
+			set
+			{
+				RadialMenuNumericGaugeTool gauge = this.Tools.Count > 0 ? this.Tools[0] as RadialMenuNumericGaugeTool : null;
+				if (gauge != null)
+					gauge.Value = value;
+				else
+					this.value = value;
+			}
+		}
 	}
 }

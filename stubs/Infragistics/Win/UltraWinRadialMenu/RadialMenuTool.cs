@@ -106,9 +106,10 @@ namespace Infragistics.Win.UltraWinRadialMenu
 					child.InitializeRadialMenu(radialMenu);
 		}
 
+		/// <summary>Whether the tool's wedge has a drill-down button (it has child tools to open).</summary>
 		internal virtual bool ShouldShowDrillDownButton()
 		{
-			return false;
+			return this.tools != null && this.tools.Count > 0;
 		}
 
 		/// <summary>The first tool below this one (depth first) with the key; null when there is none.</summary>
@@ -167,9 +168,13 @@ namespace Infragistics.Win.UltraWinRadialMenu
 			get { return this.tools != null && this.LastToggledChildToolIndex >= 0 && this.LastToggledChildToolIndex < this.tools.Count ? this.tools[this.LastToggledChildToolIndex] : null; }
 		}
 
-		/// <summary>Raises the menu's ToolClick event for the tool; a checkable tool's check state toggles first.</summary>
+		/// <summary>Raises the menu's ToolClick event for the tool; a checkable tool's check state toggles first, and a colour well's colour becomes its colour tool's colour.</summary>
 		public void PerformToolClick()
 		{
+			RadialMenuColorWellTool well = this as RadialMenuColorWellTool;
+			RadialMenuColorTool colorTool = well != null ? this.FindAncestor(typeof(RadialMenuColorTool)) as RadialMenuColorTool : null;
+			if (colorTool != null)
+				colorTool.Color = well.Color;
 			if (this.Checkable)
 				this.Checked = !this.Checked;
 			if (this.RadialMenu != null)

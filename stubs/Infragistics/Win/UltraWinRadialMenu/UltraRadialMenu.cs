@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a radial (pie) menu component (plain: holds its tools and settings, raises its events, draws nothing).
+// Stand-in for the vendor control library (not its code): a radial (pie) menu component: Show puts its control on the owner, which draws the tools as wedges round a centre button (RadialMenuView) and raises the menu's events.
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
@@ -31,9 +31,18 @@ namespace Infragistics.Win.UltraWinRadialMenu
 		public event EventHandler<RadialMenuToolValueChangedEventArgs> ToolValueChanged;
 		public event EventHandler<CenterButtonClickEventArgs> CenterButtonClick;
 
-		/// <summary>A click on the center button: it expands a collapsed menu (MenuExpanded) and collapses an expanded one (Collapse).</summary>
+		/// <summary>A click on the center button: in a child tool's level it goes back (NavigatedBack); else it expands a collapsed menu (MenuExpanded) and collapses an expanded one (Collapse).</summary>
 		internal void ClickCenterButton()
 		{
+			if (this.CanNavigateBack)
+			{
+				RadialMenuListTool list = this.centerTool as RadialMenuListTool;
+				if (list != null)
+					list.CloseUp();
+				this.NavigateBack();
+				this.FireEvent(RadialMenuEventIds.CenterButtonClick, new CenterButtonClickEventArgs(CenterButtonClickAction.NavigatedBack));
+				return;
+			}
 			this.Expanded = !this.Expanded;
 			this.FireEvent(RadialMenuEventIds.CenterButtonClick, new CenterButtonClickEventArgs(this.Expanded ? CenterButtonClickAction.MenuExpanded : CenterButtonClickAction.Collapse));
 		}
@@ -65,12 +74,21 @@ namespace Infragistics.Win.UltraWinRadialMenu
 				this.centerTool = value;
 				this.navigation.Clear();
 				value.InitializeRadialMenu(this);
+				this.Invalidate();
 			}
 		}
 
 		public MenuSettings MenuSettings
 		{
-			get { return this.menuSettings ?? (this.menuSettings = new MenuSettings()); }
+			get
+			{
+				if (this.menuSettings == null)
+				{
+					this.menuSettings = new MenuSettings();
+					this.menuSettings.Changed += this.OnMenuSettingsChanged;
+				}
+				return this.menuSettings;
+			}
 		}
 
 		public AppearancesCollection Appearances
@@ -84,14 +102,27 @@ namespace Infragistics.Win.UltraWinRadialMenu
 		}
 
 		public ImageList ImageList { get; set; }
-		public bool ShowAsControl { get; set; }
+		private bool showAsControl;
+
+		/// <summary>The stand-in always shows the menu as a control on its owner, so it reads true while shown.</summary>
+		public bool ShowAsControl
+		{
+			get { return this.showAsControl || (this.radialMenuForm != null && this.radialMenuForm.Parent != null); }
+			set { this.showAsControl = value; }
+		}
 		public System.Drawing.Color ImageTransparentColor { get; set; }
 
 		/// <summary>The control the menu belongs to (it shows over it).</summary>
 		public Control OwningControl { get; set; }
 
+		private bool expanded;
+
 		/// <summary>Whether the menu shows its tools (else only its center button).</summary>
-		public bool Expanded { get; set; }
+		public bool Expanded
+		{
+			get { return this.expanded; }
+			set { this.expanded = value; this.Invalidate(); }
+		}
 
 		private RadialMenuToolSettings toolSettings;
 
@@ -101,19 +132,31 @@ namespace Infragistics.Win.UltraWinRadialMenu
 			get { return this.toolSettings ?? (this.toolSettings = new RadialMenuToolSettings()); }
 		}
 
-		/// <summary>Whether Show has opened the menu (plain: it draws nothing).</summary>
+		/// <summary>Whether Show has opened the menu.</summary>
 		public bool IsOpen { get; private set; }
 
 		/// <summary>The screen point Show placed the menu's corner at.</summary>
 		public System.Drawing.Point Location { get; private set; }
 
-		/// <summary>Opens the menu over the owner, its corner at the screen point.</summary>
+		/// <summary>Opens the menu over the owner, its corner at the screen point: its control is put on the owner, in front (moved inside the owner where it would stick out).</summary>
 		public void Show(Control owner, System.Drawing.Point location)
 		{
 			if (this.OwningControl == null)
 				this.OwningControl = owner;
 			this.Location = location;
 			this.IsOpen = true;
+			Control host = owner ?? this.OwningControl;
+			if (host == null)
+				return;
+			Control form = this.RadialMenuForm;
+			if (form.Parent != host)
+				host.Controls.Add(form);
+			System.Drawing.Point corner = host.PointToClient(location);
+			corner.X = Math.Max(0, Math.Min(corner.X, host.ClientSize.Width - form.Width));
+			corner.Y = Math.Max(0, Math.Min(corner.Y, host.ClientSize.Height - form.Height));
+			form.Location = corner;
+			form.Visible = true;
+			form.BringToFront();
 		}
 
 		public void ResetAppearances()
@@ -124,6 +167,23 @@ namespace Infragistics.Win.UltraWinRadialMenu
 		public void ResetMenuSettings()
 		{
 			this.menuSettings = null;
+			this.OnMenuSettingsChanged(this, EventArgs.Empty);
+		}
+
+		/// <summary>The control takes the menu's size and draws the new layout.</summary>
+		private void OnMenuSettingsChanged(object sender, EventArgs e)
+		{
+			if (this.radialMenuForm == null)
+				return;
+			this.radialMenuForm.Size = this.MenuSettings.Size;
+			this.radialMenuForm.Invalidate();
+		}
+
+		/// <summary>Draws the menu's control again.</summary>
+		internal void Invalidate()
+		{
+			if (this.radialMenuForm != null)
+				this.radialMenuForm.Invalidate();
 		}
 
 		public void ResetScrollBarLook()
@@ -141,7 +201,7 @@ namespace Infragistics.Win.UltraWinRadialMenu
 			this.Expanded = false;
 		}
 
-		/// <summary>Writes the menu's tools (type, key, text, position, check state, colour, tick marks, list items, children) and its size and wedge count to the file.</summary>
+		/// <summary>Writes the menu's tools (type, key, text, key tip, position, span, visible and enabled state, check state and behaviour, colour, gauge value, tick marks, list items, children) and its size and wedge count to the file.</summary>
 		public void SaveAsXml(string fileName)
 		{
 			System.Xml.XmlDocument document = new System.Xml.XmlDocument();
@@ -164,20 +224,31 @@ namespace Infragistics.Win.UltraWinRadialMenu
 				element.SetAttribute("Key", tool.Key);
 			if (tool.Text != null)
 				element.SetAttribute("Text", tool.Text);
+			if (tool.KeyTip != null)
+				element.SetAttribute("KeyTip", tool.KeyTip);
 			element.SetAttribute("VisiblePosition", tool.VisiblePosition.ToString(invariant));
+			element.SetAttribute("WedgeSpan", tool.WedgeSpan.ToString(invariant));
+			element.SetAttribute("Visible", tool.Visible.ToString());
+			element.SetAttribute("Enabled", tool.Enabled.ToString());
 			element.SetAttribute("Checkable", tool.Checkable.ToString());
 			element.SetAttribute("Checked", tool.Checked.ToString());
+			element.SetAttribute("ChildToolCheckBehavior", tool.ChildToolCheckBehavior.ToString());
+			element.SetAttribute("LastToggledChildToolIndex", tool.LastToggledChildToolIndex.ToString(invariant));
 			System.Reflection.PropertyInfo color = tool.GetType().GetProperty("Color", typeof(System.Drawing.Color));
 			if (color != null)
 				element.SetAttribute("Color", ((System.Drawing.Color)color.GetValue(tool, null)).ToArgb().ToString(invariant));
 			RadialMenuNumericGaugeTool gauge = tool as RadialMenuNumericGaugeTool;
 			if (gauge != null)
+			{
+				element.SetAttribute("Value", gauge.Value.ToString(invariant));
 				foreach (NumericGaugeToolTickmark tickmark in gauge.Tickmarks)
 				{
 					System.Xml.XmlElement tick = document.CreateElement("Tickmark");
 					tick.SetAttribute("Value", tickmark.Value.ToString(invariant));
+					tick.SetAttribute("ShowLabel", tickmark.ShowLabel.ToString());
 					element.AppendChild(tick);
 				}
+			}
 			RadialMenuListTool list = tool as RadialMenuListTool;
 			if (list != null && list.ValueList != null)
 				foreach (ValueListItem item in list.ValueList.ValueListItems)
@@ -215,9 +286,21 @@ namespace Infragistics.Win.UltraWinRadialMenu
 				tool.Key = element.GetAttribute("Key");
 			if (element.HasAttribute("Text"))
 				tool.Text = element.GetAttribute("Text");
+			if (element.HasAttribute("KeyTip"))
+				tool.KeyTip = element.GetAttribute("KeyTip");
 			tool.VisiblePosition = int.Parse(element.GetAttribute("VisiblePosition"), invariant);
+			if (element.HasAttribute("WedgeSpan"))
+			{
+				tool.WedgeSpan = int.Parse(element.GetAttribute("WedgeSpan"), invariant);
+				tool.Visible = bool.Parse(element.GetAttribute("Visible"));
+				tool.Enabled = bool.Parse(element.GetAttribute("Enabled"));
+				tool.ChildToolCheckBehavior = (ChildToolCheckBehavior)Enum.Parse(typeof(ChildToolCheckBehavior), element.GetAttribute("ChildToolCheckBehavior"));
+				tool.LastToggledChildToolIndex = int.Parse(element.GetAttribute("LastToggledChildToolIndex"), invariant);
+			}
 			tool.Checkable = bool.Parse(element.GetAttribute("Checkable"));
 			tool.Checked = bool.Parse(element.GetAttribute("Checked"));
+			if (tool is RadialMenuNumericGaugeTool && element.HasAttribute("Value"))
+				((RadialMenuNumericGaugeTool)tool).Value = int.Parse(element.GetAttribute("Value"), invariant);
 			System.Reflection.PropertyInfo color = tool.GetType().GetProperty("Color", typeof(System.Drawing.Color));
 			if (color != null && element.HasAttribute("Color"))
 				color.SetValue(tool, System.Drawing.Color.FromArgb(int.Parse(element.GetAttribute("Color"), invariant)), null);
@@ -229,7 +312,7 @@ namespace Infragistics.Win.UltraWinRadialMenu
 				if (child.Name == "Tool")
 					tool.Tools.Add(ReadTool(child));
 				else if (child.Name == "Tickmark" && tool is RadialMenuNumericGaugeTool)
-					((RadialMenuNumericGaugeTool)tool).Tickmarks.Add(new NumericGaugeToolTickmark(int.Parse(child.GetAttribute("Value"), invariant)));
+					((RadialMenuNumericGaugeTool)tool).Tickmarks.Add(new NumericGaugeToolTickmark(int.Parse(child.GetAttribute("Value"), invariant)) { ShowLabel = child.GetAttribute("ShowLabel") != bool.FalseString });
 				else if (child.Name == "Item" && tool is RadialMenuListTool)
 					((RadialMenuListTool)tool).ValueList.ValueListItems.Add(child.GetAttribute("Value"), child.GetAttribute("Text"));
 			}
@@ -239,25 +322,45 @@ namespace Infragistics.Win.UltraWinRadialMenu
 		/// <summary>The control that shows the menu.</summary>
 		internal Control RadialMenuForm
 		{
-			get { return this.radialMenuForm ?? (this.radialMenuForm = new UltraRadialMenuControl(this)); }
+			get
+			{
+				if (this.radialMenuForm == null)
+				{
+					this.radialMenuForm = new UltraRadialMenuControl(this);
+					new Internal.RadialMenuView(this, this.radialMenuForm);
+				}
+				return this.radialMenuForm;
+			}
 		}
 
-		/// <summary>Shows the tool's level; NavigateBack returns to the level before.</summary>
+		/// <summary>Whether a child tool's level is shown (NavigateBack returns from it).</summary>
+		internal bool CanNavigateBack
+		{
+			get { return this.navigation.Count > 0; }
+		}
+
+		/// <summary>Shows the tool's level (a list tool's level is its drop-down list); NavigateBack returns to the level before.</summary>
 		internal void NavigateInto(RadialMenuTool tool)
 		{
 			this.navigation.Push(this.centerTool);
 			this.centerTool = tool;
+			this.Invalidate();
+			RadialMenuListTool list = tool as RadialMenuListTool;
+			if (list != null && this.radialMenuForm != null && this.radialMenuForm.Parent != null)
+				list.DropDown();
 		}
 
 		internal void NavigateBack()
 		{
 			if (this.navigation.Count > 0)
 				this.centerTool = this.navigation.Pop();
+			this.Invalidate();
 		}
 
 		/// <summary>Raises the event the id names.</summary>
 		internal void FireEvent(RadialMenuEventIds id, EventArgs e)
 		{
+			this.Invalidate();
 			switch (id)
 			{
 				case RadialMenuEventIds.ToolClick:

@@ -20,8 +20,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		public bool Milestone { get; set; }
 		public TaskConstraint Constraint { get; set; }
 
-		/// <summary>Whether the task's child tasks are shown.</summary>
-		public bool Expanded { get; set; }
+		/// <summary>Whether the task's child tasks are shown (they are until collapsed).</summary>
+		public bool Expanded { get; set; } = true;
 		public float PercentComplete { get; set; }
 		public System.DateTime Deadline { get; set; }
 

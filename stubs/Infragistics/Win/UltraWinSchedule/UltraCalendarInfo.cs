@@ -205,6 +205,22 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 			if (this.BeforeDisplayAppointmentRecurrenceDialog != null)
 				this.BeforeDisplayAppointmentRecurrenceDialog(this, new DisplayAppointmentRecurrenceDialogEventArgs(appointment, appointment.Recurrence != null || appointment.RecurringAppointmentRoot != null));
+			// The views show the occurrences of the recurrence set (or none for one removed).
+			this.OnViewChanged();
+		}
+
+		/// <summary>The appointments the views show from start to end: each appointment, a recurring one by its occurrences instead.</summary>
+		internal System.Collections.Generic.List<Appointment> GetShownAppointments(System.DateTime start, System.DateTime end)
+		{
+			System.Collections.Generic.List<Appointment> shown = new System.Collections.Generic.List<Appointment>();
+			foreach (Appointment appointment in this.appointments)
+			{
+				if (appointment.IsRecurringAppointmentRoot)
+					shown.AddRange(appointment.Recurrence.GetOccurrences(appointment, start, end));
+				else
+					shown.Add(appointment);
+			}
+			return shown;
 		}
 
 		/// <summary>Shows a new appointment for the times as DisplayAppointmentDialog(appointment) does (saving it adds it).</summary>
@@ -312,6 +328,20 @@ namespace Infragistics.Win.UltraWinSchedule
 				this.BeforeDisplayAppointmentDialog(this, e);
 			if (e.Cancel)
 				return;
+			if (appointment.RecurringAppointmentRoot != null)
+			{
+				// An occurrence: open it alone (it becomes a variance when saved) or its series (the recurring appointment).
+				RecurrenceEditTypeDialogResult choice;
+				using (RecurrenceEditTypeDialog ask = new RecurrenceEditTypeDialog(appointment, RecurrenceEditTypeDialogType.Open))
+				{
+					ask.ShowDialog();
+					choice = ask.Result;
+				}
+				if (choice == RecurrenceEditTypeDialogResult.Cancel)
+					return;
+				if (choice == RecurrenceEditTypeDialogResult.Series)
+					appointment = appointment.RecurringAppointmentRoot;
+			}
 			using (System.Windows.Forms.Form dialog = new System.Windows.Forms.Form())
 			{
 				dialog.Text = appointment.Subject;
@@ -338,6 +368,8 @@ namespace Infragistics.Win.UltraWinSchedule
 					description.Text = appointment.Description;
 				};
 				show();
+				// An occurrence opened alone has no recurrence of its own.
+				recurrence.Enabled = appointment.RecurringAppointmentRoot == null;
 				recurrence.Click += (sender, args) => this.DisplayAppointmentRecurrenceDialog(appointment);
 				save.Click += (sender, args) =>
 				{
@@ -353,7 +385,10 @@ namespace Infragistics.Win.UltraWinSchedule
 					this.OnValidateAppointment(validate);
 					if (!string.IsNullOrEmpty(validate.Message))
 						System.Windows.Forms.MessageBox.Show(dialog, validate.Message);
-					if (validate.SaveChanges && !this.Appointments.Contains(appointment))
+					Appointment root = appointment.RecurringAppointmentRoot;
+					if (validate.SaveChanges && root != null && root.Recurrence != null && !root.Recurrence.Variances.Contains(appointment))
+						root.Recurrence.Variances.Add(appointment);
+					else if (validate.SaveChanges && root == null && !this.Appointments.Contains(appointment))
 						this.Appointments.Add(appointment);
 					else if (!validate.SaveChanges)
 					{

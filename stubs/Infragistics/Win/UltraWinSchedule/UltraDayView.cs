@@ -48,8 +48,9 @@ namespace Infragistics.Win.UltraWinSchedule
 			set { this.allDayEventAreaPreferredMaxHeight = value; this.Invalidate(); }
 		}
 
-		private const int AllDayLineHeight = 18;
-		private const int ScrollWidth = 16;
+		// An all-day event's line and the all-day area's scroll buttons (half as large again under touch metrics).
+		private int AllDayLineHeight { get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 18); } }
+		private int ScrollWidth { get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 16); } }
 		private int allDayScroll;
 		private System.Windows.Forms.VScrollBar allDayScrollBar;
 
@@ -57,7 +58,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		private System.Collections.Generic.List<Appointment> AllDayEvents(System.DateTime day, string key)
 		{
 			System.Collections.Generic.List<Appointment> events = new System.Collections.Generic.List<Appointment>();
-			foreach (Appointment appointment in this.CalendarInfo.Appointments)
+			foreach (Appointment appointment in this.CalendarInfo.GetShownAppointments(day, day.AddDays(1)))
 				if (appointment.AllDayEvent && (appointment.OwnerKey ?? string.Empty) == key && appointment.StartDateTime < day.AddDays(1) && appointment.EndDateTime > day)
 					events.Add(appointment);
 			return events;
@@ -113,21 +114,43 @@ namespace Infragistics.Win.UltraWinSchedule
 			if (scrolls && bar && this.allDayScrollBar == null)
 			{
 				this.allDayScrollBar = new System.Windows.Forms.VScrollBar();
-				this.allDayScrollBar.ValueChanged += (sender, e) => { this.allDayScroll = System.Math.Max(0, this.allDayScrollBar.Value); this.Invalidate(); };
+				this.allDayScrollBar.ValueChanged += (sender, e) =>
+				{
+					if (this.arrangingAllDayScrollBar)
+						return;
+					this.allDayScroll = System.Math.Max(0, this.allDayScrollBar.Value);
+					this.Invalidate();
+				};
 				this.Controls.Add(this.allDayScrollBar);
 			}
 			if (this.allDayScrollBar == null)
 				return;
-			this.allDayScrollBar.Visible = scrolls && bar;
-			if (!this.allDayScrollBar.Visible)
-				return;
-			this.allDayScrollBar.Bounds = new System.Drawing.Rectangle(this.ClientSize.Width - ScrollWidth, HeaderHeight, ScrollWidth, this.AllDayAreaHeight);
-			int scroll = this.allDayScroll;
-			this.allDayScrollBar.Value = 0;
-			this.allDayScrollBar.Maximum = lines - 1;
-			this.allDayScrollBar.LargeChange = System.Math.Min(shown, lines);
-			this.allDayScrollBar.Value = System.Math.Min(scroll, lines - 1);
+			// This runs while the view paints: only what changed is set, and the bar's own changes made here start no new paint.
+			this.arrangingAllDayScrollBar = true;
+			try
+			{
+				if (this.allDayScrollBar.Visible != (scrolls && bar))
+					this.allDayScrollBar.Visible = scrolls && bar;
+				if (!(scrolls && bar))
+					return;
+				System.Drawing.Rectangle bounds = new System.Drawing.Rectangle(this.ClientSize.Width - ScrollWidth, HeaderHeight, ScrollWidth, this.AllDayAreaHeight);
+				if (this.allDayScrollBar.Bounds != bounds)
+					this.allDayScrollBar.Bounds = bounds;
+				int scroll = this.allDayScroll;
+				if (this.allDayScrollBar.Maximum != lines - 1)
+					this.allDayScrollBar.Maximum = lines - 1;
+				if (this.allDayScrollBar.LargeChange != System.Math.Min(shown, lines))
+					this.allDayScrollBar.LargeChange = System.Math.Min(shown, lines);
+				if (this.allDayScrollBar.Value != System.Math.Min(scroll, lines - 1))
+					this.allDayScrollBar.Value = System.Math.Min(scroll, lines - 1);
+			}
+			finally
+			{
+				this.arrangingAllDayScrollBar = false;
+			}
 		}
+
+		private bool arrangingAllDayScrollBar;
 		public DayViewGroupingStyle GroupingStyle { get; set; }
 		public DayViewColumnScrolling ColumnScrolling { get; set; }
 		public DefaultableBoolean AllowColumnResizing { get; set; }
@@ -353,8 +376,83 @@ namespace Infragistics.Win.UltraWinSchedule
 		void Infragistics.Shared.ISelectionManager.OnDragEnd(bool cancelled) { }
 
 		private const int DescriptorWidth = 50;
-		private const int SlotHeight = 18;
-		private const int HeaderHeight = 20;
+
+		// A time slot's and the day headers' heights (half as high again under touch metrics).
+		private int SlotHeight { get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 18); } }
+		private int HeaderHeight { get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 20); } }
+
+		private System.Windows.Forms.VScrollBar slotScrollBar;
+		private bool arrangingSlotScrollBar;
+
+		/// <summary>The right edge of the columns: left of the slots' scroll bar while it shows.</summary>
+		private int SlotsRight
+		{
+			get { return this.ClientSize.Width - (this.slotScrollBar != null && this.slotScrollBar.Visible ? this.slotScrollBar.Width : 0); }
+		}
+
+		/// <summary>How many slots show whole below the all-day area.</summary>
+		private int ShownSlots
+		{
+			get { return System.Math.Max(1, (this.ClientSize.Height - this.SlotsTop) / this.SlotHeight); }
+		}
+
+		/// <summary>Scrolls the slots so that the slot of the index is the top one (kept within the slots).</summary>
+		private void ScrollToSlot(int index)
+		{
+			index = System.Math.Max(0, System.Math.Min(index, this.TimeSlots.Count - this.ShownSlots));
+			if (this.TimeSlots.Count == 0 || index == this.TopSlotIndex)
+				return;
+			this.FirstVisibleTimeSlot = this.TimeSlots[index];
+			this.Invalidate();
+		}
+
+		/// <summary>While there are more slots than show, a scroll bar right of them moves them (set while the view paints: only what changed, and its own changes start no scroll).</summary>
+		private void ArrangeSlotScrolling()
+		{
+			bool needed = this.TimeSlots.Count > this.ShownSlots;
+			if (needed && this.slotScrollBar == null)
+			{
+				this.slotScrollBar = new System.Windows.Forms.VScrollBar();
+				this.slotScrollBar.ValueChanged += (sender, e) =>
+				{
+					if (!this.arrangingSlotScrollBar)
+						this.ScrollToSlot(this.slotScrollBar.Value);
+				};
+				this.Controls.Add(this.slotScrollBar);
+			}
+			if (this.slotScrollBar == null)
+				return;
+			this.arrangingSlotScrollBar = true;
+			try
+			{
+				if (this.slotScrollBar.Visible != needed)
+					this.slotScrollBar.Visible = needed;
+				if (!needed)
+					return;
+				int width = Infragistics.Win.Touch.UltraTouchProvider.Scale(this, System.Windows.Forms.SystemInformation.VerticalScrollBarWidth);
+				System.Drawing.Rectangle bounds = new System.Drawing.Rectangle(this.ClientSize.Width - width, this.SlotsTop, width, System.Math.Max(0, this.ClientSize.Height - this.SlotsTop));
+				if (this.slotScrollBar.Bounds != bounds)
+					this.slotScrollBar.Bounds = bounds;
+				int maximum = this.TimeSlots.Count - 1, page = this.ShownSlots;
+				if (this.slotScrollBar.Maximum != maximum)
+					this.slotScrollBar.Maximum = maximum;
+				if (this.slotScrollBar.LargeChange != page)
+					this.slotScrollBar.LargeChange = page;
+				if (this.slotScrollBar.Value != System.Math.Min(this.TopSlotIndex, maximum))
+					this.slotScrollBar.Value = System.Math.Min(this.TopSlotIndex, maximum);
+			}
+			finally
+			{
+				this.arrangingSlotScrollBar = false;
+			}
+		}
+
+		/// <summary>The wheel scrolls the slots three at a time.</summary>
+		protected override void OnMouseWheel(System.Windows.Forms.MouseEventArgs e)
+		{
+			base.OnMouseWheel(e);
+			this.ScrollToSlot(this.TopSlotIndex - System.Math.Sign(e.Delta) * 3);
+		}
 
 		/// <summary>The index of the slot drawn at the top: the first visible slot's, else the one at 7:00.</summary>
 		private int TopSlotIndex
@@ -388,7 +486,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			int columns = days.Count * owners.Count;
 			if (point.X < DescriptorWidth || point.Y < this.SlotsTop || columns == 0)
 				return false;
-			int column = (point.X - DescriptorWidth) / System.Math.Max(1, (this.ClientSize.Width - DescriptorWidth) / columns);
+			int column = (point.X - DescriptorWidth) / System.Math.Max(1, (this.SlotsRight - DescriptorWidth) / columns);
 			int slot = this.TopSlotIndex + (point.Y - this.SlotsTop) / SlotHeight;
 			if (column >= columns || slot >= this.TimeSlots.Count)
 				return false;
@@ -427,7 +525,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>> layout = new System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>>();
 			VisibleDaysCollection days = this.VisibleDays;
 			System.Collections.Generic.List<Owner> owners = this.ShownOwners();
-			int width = System.Math.Max(1, (this.ClientSize.Width - DescriptorWidth) / System.Math.Max(1, days.Count * owners.Count));
+			int width = System.Math.Max(1, (this.SlotsRight - DescriptorWidth) / System.Math.Max(1, days.Count * owners.Count));
 			double slotMinutes = (int)this.timeSlotInterval;
 			double topMinutes = this.TimeSlots.Count == 0 ? 0 : this.TimeSlots[this.TopSlotIndex].StartTime.TimeOfDay.TotalMinutes;
 			int slotsTop = this.SlotsTop;
@@ -436,7 +534,7 @@ namespace Infragistics.Win.UltraWinSchedule
 				System.DateTime day = days[column / owners.Count].Date;
 				string key = owners[column % owners.Count].Key;
 				System.Collections.Generic.List<Appointment> shown = new System.Collections.Generic.List<Appointment>();
-				foreach (Appointment appointment in this.CalendarInfo.Appointments)
+				foreach (Appointment appointment in this.CalendarInfo.GetShownAppointments(day, day.AddDays(1)))
 					if (!appointment.AllDayEvent && (appointment.OwnerKey ?? string.Empty) == key && appointment.StartDateTime < day.AddDays(1) && appointment.EndDateTime > day)
 						shown.Add(appointment);
 				shown.Sort((a, b) => a.StartDateTime.CompareTo(b.StartDateTime));
@@ -518,14 +616,26 @@ namespace Infragistics.Win.UltraWinSchedule
 			{
 				this.dragging = true;
 				this.SelectTimeSlots(time.Value, time.Value);
+				// Under touch metrics a drag (a swipe) scrolls the slots instead of selecting them.
+				if (Infragistics.Win.Touch.UltraTouchProvider.IsTouchEnabled(this))
+				{
+					this.panFromY = e.Y;
+					this.panFromSlot = this.TopSlotIndex;
+				}
 			}
 		}
 
 		private bool dragging;
+		private int panFromY = -1, panFromSlot;
 
 		protected override void OnMouseMove(System.Windows.Forms.MouseEventArgs e)
 		{
 			base.OnMouseMove(e);
+			if (this.dragging && this.panFromY >= 0)
+			{
+				this.ScrollToSlot(this.panFromSlot + (this.panFromY - e.Y) / this.SlotHeight);
+				return;
+			}
 			System.DateTime? time = this.dragging ? this.SlotTimeFromPoint(e.Location) : null;
 			if (time != null && this.selectionAnchor != null && time.Value.Date == this.selectionAnchor.Value.Date)
 				this.SelectTimeSlots(this.selectionAnchor.Value, time.Value);
@@ -560,6 +670,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 			base.OnMouseUp(e);
 			this.dragging = false;
+			this.panFromY = -1;
 		}
 
 		/// <summary>Whether the time is in the owner's working hours: per the owner's settings for its date, else for a recurrence
@@ -567,14 +678,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// IsWorkDay False make the day free; where no settings say whether it is a work day, the calendar's day of the week does.</summary>
 		private bool IsWorkingTime(Owner owner, System.DateTime time)
 		{
-			System.Collections.Generic.List<TimeSlotSettings> levels = new System.Collections.Generic.List<TimeSlotSettings>();
-			if (owner.DateSettings[time.Date] != null)
-				levels.Add(owner.DateSettings[time.Date]);
-			foreach (OwnerRecurringDateSettings recurring in owner.RecurringDateSettings)
-				if (recurring.Recurrence.GetDateOfNextOccurrence(time.Date) == time.Date)
-					levels.Add(recurring);
+			System.Collections.Generic.List<TimeSlotSettings> levels = this.SettingsLevels(owner, time.Date);
 			DayOfWeekSettings weekday = owner.DayOfWeekSettings[time.DayOfWeek];
-			levels.Add(weekday);
 			DefaultableBoolean workDay = DefaultableBoolean.Default;
 			TimeRangesCollection hours = null;
 			foreach (TimeSlotSettings level in levels)
@@ -594,9 +699,27 @@ namespace Infragistics.Win.UltraWinSchedule
 			return false;
 		}
 
-		/// <summary>A slot's color: the owner's (else the view's) working or non-working hour appearance, else the owner's color scheme's.</summary>
+		/// <summary>The owner's settings that apply to the date, first the first: its settings for the date, those of a recurrence falling on it, those for its day of the week.</summary>
+		private System.Collections.Generic.List<TimeSlotSettings> SettingsLevels(Owner owner, System.DateTime date)
+		{
+			System.Collections.Generic.List<TimeSlotSettings> levels = new System.Collections.Generic.List<TimeSlotSettings>();
+			if (owner.DateSettings[date] != null)
+				levels.Add(owner.DateSettings[date]);
+			foreach (OwnerRecurringDateSettings recurring in owner.RecurringDateSettings)
+				if (recurring.Recurrence.GetDateOfNextOccurrence(date) == date)
+					levels.Add(recurring);
+			levels.Add(owner.DayOfWeekSettings[date.DayOfWeek]);
+			return levels;
+		}
+
+		/// <summary>A slot's color: the back color of a time range appearance of the owner's settings covering it, else the owner's (else
+		/// the view's) working or non-working hour appearance, else the owner's color scheme's.</summary>
 		private System.Drawing.Color SlotBackColor(Owner owner, System.DateTime time)
 		{
+			foreach (TimeSlotSettings level in this.SettingsLevels(owner, time.Date))
+				foreach (TimeRangeAppearance range in level.TimeRangeAppearances)
+					if (time.TimeOfDay >= range.TimeRange.StartTime && time.TimeOfDay < range.TimeRange.EndTime && range.Appearance != null && !range.Appearance.BackColor.IsEmpty)
+						return range.Appearance.BackColor;
 			bool working = this.IsWorkingTime(owner, time);
 			System.Drawing.Color color = working
 				? (owner.HasWorkingHourTimeSlotAppearance ? owner.WorkingHourTimeSlotAppearance.BackColor : System.Drawing.Color.Empty)
@@ -618,7 +741,8 @@ namespace Infragistics.Win.UltraWinSchedule
 			VisibleDaysCollection days = this.VisibleDays;
 			System.Collections.Generic.List<Owner> owners = this.ShownOwners();
 			int columns = System.Math.Max(1, days.Count * owners.Count);
-			int width = System.Math.Max(1, (this.ClientSize.Width - DescriptorWidth) / columns);
+			this.ArrangeSlotScrolling();
+			int width = System.Math.Max(1, (this.SlotsRight - DescriptorWidth) / columns);
 			System.Drawing.Graphics g = e.Graphics;
 			for (int column = 0; column < days.Count * owners.Count; column++)
 			{
@@ -629,7 +753,16 @@ namespace Infragistics.Win.UltraWinSchedule
 				string text = day.Date.ToString(string.IsNullOrEmpty(this.DayTextFormat) ? "d" : this.DayTextFormat);
 				if (owners.Count > 1)
 					text += " - " + owners[column % owners.Count];
-				System.Windows.Forms.TextRenderer.DrawText(g, text, this.Font, header, this.ForeColor);
+				// The heading is a heading area holding its caption's text element; the draw filter is asked about it (before and after
+				// the area is drawn) ahead of the caption, which it may change.
+				DayView.HeadingAreaUIElement heading = new DayView.HeadingAreaUIElement(this.UIElement) { Rect = header };
+				TextUIElement caption = new TextUIElement(heading, text) { Rect = header };
+				heading.ChildElements.Add(caption);
+				AppearanceData look = new AppearanceData();
+				if (this.FilterDraw(heading, g, DrawPhase.BeforeDrawElement, ref look))
+					continue;
+				this.FilterDraw(heading, g, DrawPhase.AfterDrawElement, ref look);
+				System.Windows.Forms.TextRenderer.DrawText(g, caption.Text, this.Font, header, look.ForeColor.IsEmpty ? this.ForeColor : look.ForeColor);
 			}
 			int top = this.TopSlotIndex;
 			// The all-day events of each column, a line each from the scrolled line on, under the headers.
@@ -667,10 +800,15 @@ namespace Infragistics.Win.UltraWinSchedule
 					System.Drawing.Rectangle cell = new System.Drawing.Rectangle(DescriptorWidth + column * width, y, width - 1, SlotHeight - 1);
 					System.DateTime time = days[column / owners.Count].Date.Add(start);
 					bool selected = this.selectionAnchor != null && time >= this.selectionStart && time < this.selectionEnd;
+					// The slot's element (in its day's) is offered to the draw filter first; a back colour it sets fills the slot.
+					DayView.TimeSlotUIElement slotElement = new DayView.TimeSlotUIElement(new DayView.DayUIElement(this.UIElement, time), this.TimeSlots[slot]) { Rect = cell };
+					AppearanceData look = new AppearanceData();
+					if (this.FilterDraw(slotElement, g, DrawPhase.BeforeDrawElement, ref look))
+						continue;
 					if (selected)
 						g.FillRectangle(System.Drawing.SystemBrushes.Highlight, cell);
 					else
-						using (System.Drawing.SolidBrush brush = new System.Drawing.SolidBrush(this.SlotBackColor(owners[column % owners.Count], time)))
+						using (System.Drawing.SolidBrush brush = new System.Drawing.SolidBrush(look.BackColor.IsEmpty ? this.SlotBackColor(owners[column % owners.Count], time) : look.BackColor))
 							g.FillRectangle(brush, cell);
 					g.DrawRectangle(System.Drawing.Pens.LightGray, cell);
 				}
@@ -682,8 +820,22 @@ namespace Infragistics.Win.UltraWinSchedule
 				g.FillRectangle(System.Drawing.Brushes.LightSteelBlue, box);
 				bool selected = this.CalendarInfo.SelectedAppointments.Contains(shown.Key);
 				g.DrawRectangle(selected ? System.Drawing.Pens.Black : System.Drawing.Pens.SteelBlue, box.X, box.Y, box.Width - 1, box.Height - 1);
-				System.Windows.Forms.TextRenderer.DrawText(g, shown.Key.Subject, this.Font, box, System.Drawing.Color.Black,
-					System.Windows.Forms.TextFormatFlags.WordBreak | System.Windows.Forms.TextFormatFlags.EndEllipsis);
+				// The appointment's element holds its subject's text element; the creation filter may add elements (images) or move it.
+				DayView.AppointmentUIElement appointment = new DayView.AppointmentUIElement(this.UIElement, shown.Key) { Rect = box };
+				IUIElementCreationFilter filter = this.CreationFilter;
+				if (filter == null || !filter.BeforeCreateChildElements(appointment))
+					appointment.ChildElements.Add(new EditorWithTextUIElement(appointment) { Rect = box });
+				if (filter != null)
+					filter.AfterCreateChildElements(appointment);
+				foreach (UIElement child in appointment.ChildElements)
+				{
+					ImageUIElement image = child as ImageUIElement;
+					if (image != null && image.Image != null)
+						g.DrawImage(image.Image, image.Rect);
+					else if (child is EditorWithTextUIElement)
+						System.Windows.Forms.TextRenderer.DrawText(g, shown.Key.Subject, this.Font, System.Drawing.Rectangle.Intersect(child.Rect, box), System.Drawing.Color.Black,
+							System.Windows.Forms.TextFormatFlags.WordBreak | System.Windows.Forms.TextFormatFlags.EndEllipsis);
+				}
 			}
 		}
 	}

@@ -119,6 +119,9 @@ namespace Infragistics.Win.UltraWinSchedule
 			Infragistics.Shared.ISelectionManager manager = this as Infragistics.Shared.ISelectionManager;
 			if (e.Button != System.Windows.Forms.MouseButtons.Left)
 				return;
+			// Under touch metrics a drag (a swipe) sideways scrolls the months; a tap still picks a day.
+			this.panFromX = Infragistics.Win.Touch.UltraTouchProvider.IsTouchEnabled(this) ? e.X : -1;
+			this.panFromMonth = this.FirstMonth;
 			MonthViewMulti.DayUIElement day = this.FindElement<MonthViewMulti.DayUIElement>(this.UIElement, e.Location, false);
 			if (manager == null)
 			{
@@ -150,6 +153,11 @@ namespace Infragistics.Win.UltraWinSchedule
 		protected override void OnMouseMove(System.Windows.Forms.MouseEventArgs e)
 		{
 			base.OnMouseMove(e);
+			if (this.panFromX >= 0 && e.Button == System.Windows.Forms.MouseButtons.Left)
+			{
+				this.ScrollMonths(this.panFromMonth, (int)System.Math.Round((double)(this.panFromX - e.X) / System.Math.Max(1, this.MonthDimensionsResolved.Width)));
+				return;
+			}
 			Infragistics.Shared.ISelectionManager manager = this as Infragistics.Shared.ISelectionManager;
 			if (manager == null || this.dragItem == null || e.Button != System.Windows.Forms.MouseButtons.Left)
 				return;
@@ -164,12 +172,33 @@ namespace Infragistics.Win.UltraWinSchedule
 		protected override void OnMouseUp(System.Windows.Forms.MouseEventArgs e)
 		{
 			base.OnMouseUp(e);
+			this.panFromX = -1;
 			Infragistics.Shared.ISelectionManager manager = this as Infragistics.Shared.ISelectionManager;
 			if (manager == null || this.dragItem == null)
 				return;
 			this.dragItem = this.lastDragItem = null;
 			MouseMessageInfo info = new MouseMessageInfo { X = e.X, Y = e.Y, Buttons = e.Button };
 			manager.OnMouseUp(ref info);
+		}
+
+		private int panFromX = -1;
+		private System.DateTime panFromMonth;
+
+		/// <summary>Shows the months from the month the given number of months after the one given.</summary>
+		private void ScrollMonths(System.DateTime from, int months)
+		{
+			System.DateTime first = from.AddMonths(months);
+			if (first == this.FirstMonth)
+				return;
+			this.FirstMonth = first;
+			this.Relayout();
+		}
+
+		/// <summary>The wheel scrolls a month a notch.</summary>
+		protected override void OnMouseWheel(System.Windows.Forms.MouseEventArgs e)
+		{
+			base.OnMouseWheel(e);
+			this.ScrollMonths(this.FirstMonth, -System.Math.Sign(e.Delta));
 		}
 
 		/// <summary>Scrolls the month into view (the stand-in draws no months).</summary>
@@ -287,10 +316,17 @@ namespace Infragistics.Win.UltraWinSchedule
 				if (text != null)
 				{
 					MonthViewMulti.DayUIElement day = element as MonthViewMulti.DayUIElement;
+					// A day is offered to the draw filter first; the colours it sets fill the day and draw its number.
+					AppearanceData look = new AppearanceData();
+					if (day != null && this.FilterDraw(day, g, DrawPhase.BeforeDrawElement, ref look))
+						continue;
+					if (!look.BackColor.IsEmpty)
+						using (System.Drawing.SolidBrush brush = new System.Drawing.SolidBrush(look.BackColor))
+							g.FillRectangle(brush, day.Rect);
 					if (day != null && !day.IsTrailingDay && day.Day.Selected)
 						g.FillRectangle(System.Drawing.SystemBrushes.Highlight, day.Rect);
 					bool grey = day != null && (day.IsTrailingDay || !day.Day.Enabled);
-					System.Windows.Forms.TextRenderer.DrawText(g, text.Text, this.Font, text.Rect, grey ? System.Drawing.SystemColors.GrayText : day != null && !day.IsTrailingDay && day.Day.Selected ? System.Drawing.SystemColors.HighlightText : this.ForeColor,
+					System.Windows.Forms.TextRenderer.DrawText(g, text.Text, this.Font, text.Rect, grey ? System.Drawing.SystemColors.GrayText : day != null && !day.IsTrailingDay && day.Day.Selected ? System.Drawing.SystemColors.HighlightText : !look.ForeColor.IsEmpty ? look.ForeColor : this.ForeColor,
 						System.Windows.Forms.TextFormatFlags.HorizontalCenter | System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.SingleLine);
 				}
 				this.Paint(g, child);

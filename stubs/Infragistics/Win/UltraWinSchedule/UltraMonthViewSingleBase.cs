@@ -53,8 +53,9 @@ namespace Infragistics.Win.UltraWinSchedule
 			set { this.appearance = value; }
 		}
 
-		private const int HeaderHeight = 20;
-		private const int LineHeight = 16;
+		// The day-of-week header's and an appointment line's heights (half as high again under touch metrics).
+		private int HeaderHeight { get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 20); } }
+		private int LineHeight { get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 16); } }
 
 		public UIElementBorderStyle BorderStyle { get; set; }
 		public ActivityDisplayStyleEnum ActivityDisplayStyle { get; set; } = ActivityDisplayStyleEnum.All;
@@ -152,6 +153,46 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.CalendarInfo.ClearSelectedDays(null);
 			this.CalendarInfo.GetDay(day.Date, true).Selected = true;
 			this.CalendarInfo.ActivateDay(day.Date);
+			// Under touch metrics a drag (a swipe) up or down scrolls the weeks.
+			if (Infragistics.Win.Touch.UltraTouchProvider.IsTouchEnabled(this))
+			{
+				this.panFromY = e.Y;
+				this.panFromDate = this.FirstShownDate;
+			}
+		}
+
+		private int panFromY = -1;
+		private System.DateTime panFromDate;
+
+		protected override void OnMouseMove(System.Windows.Forms.MouseEventArgs e)
+		{
+			base.OnMouseMove(e);
+			if (this.panFromY >= 0 && e.Button == System.Windows.Forms.MouseButtons.Left)
+				this.ScrollDayIntoView(this.panFromDate.AddDays(7 * ((this.panFromY - e.Y) / this.CellSize.Height)), true);
+		}
+
+		protected override void OnMouseUp(System.Windows.Forms.MouseEventArgs e)
+		{
+			base.OnMouseUp(e);
+			this.panFromY = -1;
+		}
+
+		/// <summary>A double click on an appointment opens its dialog.</summary>
+		protected override void OnMouseDoubleClick(System.Windows.Forms.MouseEventArgs e)
+		{
+			base.OnMouseDoubleClick(e);
+			Appointment appointment = e.Button == System.Windows.Forms.MouseButtons.Left ? this.GetActivityFromPoint(e.X, e.Y) as Appointment : null;
+			if (appointment == null)
+				return;
+			this.CalendarInfo.DisplayAppointmentDialog(appointment);
+			this.Invalidate();
+		}
+
+		/// <summary>The wheel scrolls a week a notch.</summary>
+		protected override void OnMouseWheel(System.Windows.Forms.MouseEventArgs e)
+		{
+			base.OnMouseWheel(e);
+			this.ScrollDayIntoView(this.FirstShownDate.AddDays(-7 * System.Math.Sign(e.Delta)), true);
 		}
 
 		/// <summary>The arrow keys reach the view's key mappings.</summary>
@@ -212,7 +253,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			foreach (Holiday holiday in info.Holidays)
 				if (holiday.StartDate.Date <= date && date <= holiday.EndDate.Date)
 					activities.Add(holiday);
-			foreach (Appointment appointment in info.Appointments)
+			foreach (Appointment appointment in info.GetShownAppointments(date, date.AddDays(1)))
 				if (appointment.StartDateTime.Date == date && (only == null || appointment.OwnerKey == only.Key))
 					activities.Add(appointment);
 			foreach (Note note in info.Notes)
@@ -284,24 +325,45 @@ namespace Infragistics.Win.UltraWinSchedule
 				{
 					System.DateTime date = this.FirstShownDate.AddDays(row * 7 + column);
 					System.Drawing.Rectangle bounds = new System.Drawing.Rectangle(column * cell.Width, HeaderHeight + row * cell.Height, cell.Width, cell.Height);
+					// The day's element and its day number's are offered to the draw filter first; the colours it sets fill them and draw their text.
+					UIElement day = this is UltraWeekView ? (UIElement)new WeekView.DayUIElement(null, date) { Rect = bounds } : new MonthViewSingle.DayUIElement(null, date) { Rect = bounds };
+					UIElement number = this is UltraWeekView ? (UIElement)new WeekView.DayNumberUIElement(day) : new MonthViewSingle.DayNumberUIElement(day);
+					number.Rect = new System.Drawing.Rectangle(bounds.X + 1, bounds.Y + 1, bounds.Width - 2, LineHeight - 1);
+					AppearanceData dayLook = new AppearanceData(), numberLook = new AppearanceData();
+					if (this.FilterDraw(day, g, DrawPhase.BeforeDrawElement, ref dayLook))
+						continue;
+					this.FillLook(g, bounds, dayLook);
 					g.DrawRectangle(System.Drawing.SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
+					bool numberDrawn = this.FilterDraw(number, g, DrawPhase.BeforeDrawElement, ref numberLook);
+					this.FillLook(g, number.Rect, numberLook);
 					// The calendar's active day shows its date line highlighted.
 					bool active = this.CalendarInfo.ActiveDay != null && this.CalendarInfo.ActiveDay.Date == date;
 					if (active)
 						g.FillRectangle(System.Drawing.SystemBrushes.Highlight, bounds.X + 1, bounds.Y + 1, bounds.Width - 2, LineHeight - 1);
-					System.Windows.Forms.TextRenderer.DrawText(g, date.ToString("d"), this.Font, new System.Drawing.Rectangle(bounds.X + 2, bounds.Y, bounds.Width - 4, LineHeight), active ? System.Drawing.SystemColors.HighlightText : this.ForeColor, flags);
+					if (!numberDrawn)
+						System.Windows.Forms.TextRenderer.DrawText(g, date.ToString("d"), this.Font, new System.Drawing.Rectangle(bounds.X + 2, bounds.Y, bounds.Width - 4, LineHeight), active ? System.Drawing.SystemColors.HighlightText : numberLook.ForeColor.IsEmpty ? this.ForeColor : numberLook.ForeColor, flags);
 					System.Collections.Generic.List<object> activities = this.GetActivities(date);
 					for (int i = 0; i < activities.Count; i++)
 					{
 						object activity = activities[i];
 						string text = activity is Holiday ? ((Holiday)activity).Name : activity is Appointment ? ((Appointment)activity).Subject : ((Note)activity).Description;
 						System.Drawing.Rectangle line = new System.Drawing.Rectangle(bounds.X + 4, bounds.Y + (i + 1) * LineHeight, bounds.Width - 6, LineHeight);
+						if (line.Bottom > bounds.Bottom)
+							break;
 						if (activity is Appointment && this.CalendarInfo.SelectedAppointments.Contains((Appointment)activity))
 							g.DrawRectangle(System.Drawing.SystemPens.Highlight, line.X, line.Y, line.Width - 1, line.Height - 1);
-						System.Windows.Forms.TextRenderer.DrawText(g, text, this.Font, line, this.ForeColor, flags);
+						System.Windows.Forms.TextRenderer.DrawText(g, text, this.Font, line, dayLook.ForeColor.IsEmpty ? this.ForeColor : dayLook.ForeColor, flags);
 					}
 				}
 			}
+		}
+
+		/// <summary>Fills the rectangle with the back colour the draw filter set, if any.</summary>
+		private void FillLook(System.Drawing.Graphics g, System.Drawing.Rectangle rect, AppearanceData look)
+		{
+			if (!look.BackColor.IsEmpty)
+				using (System.Drawing.SolidBrush brush = new System.Drawing.SolidBrush(look.BackColor))
+					g.FillRectangle(brush, rect);
 		}
 	}
 }

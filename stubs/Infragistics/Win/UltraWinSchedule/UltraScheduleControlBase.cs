@@ -60,11 +60,37 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.Invalidate();
 		}
 
-		/// <summary>The filter that may draw the control's elements itself (kept; the stand-in draws plainly).</summary>
-		public IUIElementDrawFilter DrawFilter { get; set; }
+		private IUIElementDrawFilter drawFilter;
+		private IUIElementCreationFilter creationFilter;
 
-		/// <summary>The filter that may change the control's element tree (kept; the stand-in makes the elements of its month view only).</summary>
-		public IUIElementCreationFilter CreationFilter { get; set; }
+		/// <summary>The filter asked about the elements the views draw (a day view's headings and time slots, the days of the week and
+		/// month views); a change draws the control again.</summary>
+		public IUIElementDrawFilter DrawFilter
+		{
+			get { return this.drawFilter; }
+			set { this.drawFilter = value; this.Invalidate(); }
+		}
+
+		/// <summary>The filter asked as elements make their children (a day view's appointments); a change draws the control again.</summary>
+		public IUIElementCreationFilter CreationFilter
+		{
+			get { return this.creationFilter; }
+			set { this.creationFilter = value; this.Invalidate(); }
+		}
+
+		/// <summary>Asks the draw filter about the element for the phase, where it takes that phase: true when the filter drew the element
+		/// itself. The appearance is what the element is drawn with; the filter may change it.</summary>
+		internal bool FilterDraw(UIElement element, System.Drawing.Graphics graphics, DrawPhase phase, ref AppearanceData appearance)
+		{
+			if (this.drawFilter == null)
+				return false;
+			UIElementDrawParams drawParams = new UIElementDrawParams { Graphics = graphics, Element = element, ElementDrawingRect = element.Rect, AppearanceData = appearance, DrawPhase = phase };
+			if ((this.drawFilter.GetPhasesToFilter(ref drawParams) & phase) == 0)
+				return false;
+			bool drawn = this.drawFilter.DrawElement(phase, ref drawParams);
+			appearance = drawParams.AppearanceData;
+			return drawn;
+		}
 
 		public void BeginInit()
 		{

@@ -26,7 +26,17 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.Invalidate();
 		}
 
-		private const int BandHeight = 20, BarHeight = 20, MinRowHeight = 30;
+		// The heights of a header band, an appointment's bar and the lowest row (half as high again under touch metrics).
+		private int BandHeight { get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 20); } }
+		private int BarHeight { get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 20); } }
+		private int MinRowHeight { get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 30); } }
+
+		/// <summary>The scroll bar is half as high again under touch metrics.</summary>
+		protected override void OnLayout(System.Windows.Forms.LayoutEventArgs e)
+		{
+			this.scroll.Height = Infragistics.Win.Touch.UltraTouchProvider.Scale(this, System.Windows.Forms.SystemInformation.HorizontalScrollBarHeight);
+			base.OnLayout(e);
+		}
 		private readonly System.Windows.Forms.HScrollBar scroll = new System.Windows.Forms.HScrollBar { Dock = System.Windows.Forms.DockStyle.Bottom, Minimum = -1000, Maximum = 1000, LargeChange = 1 };
 		private System.DateTime? origin;
 
@@ -127,7 +137,8 @@ namespace Infragistics.Win.UltraWinSchedule
 			foreach (Owner owner in this.ShownOwners())
 			{
 				System.Collections.Generic.List<Appointment> shown = new System.Collections.Generic.List<Appointment>();
-				foreach (Appointment appointment in this.CalendarInfo.Appointments)
+				// Recurring appointments by their occurrences in the columns in view.
+				foreach (Appointment appointment in this.CalendarInfo.GetShownAppointments(first, first + new System.TimeSpan(this.ColumnSpan.Ticks * ((this.ClientSize.Width - this.OwnerHeaderWidth) / this.ColumnPixels + 1))))
 					if ((appointment.OwnerKey ?? string.Empty) == owner.Key)
 						shown.Add(appointment);
 				shown.Sort((a, b) => a.StartDateTime.CompareTo(b.StartDateTime));

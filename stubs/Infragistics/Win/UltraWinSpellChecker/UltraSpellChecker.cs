@@ -204,11 +204,16 @@ namespace Infragistics.Win.UltraWinSpellChecker
 
 		private readonly System.Collections.Generic.Dictionary<Control, SpellCheckerSettings> settings = new System.Collections.Generic.Dictionary<Control, SpellCheckerSettings>();
 
-		/// <summary>Sets the control's settings; in AsYouType mode a checked rich text box gets its misspelt words underlined in red as its text changes.</summary>
+		/// <summary>Sets the control's settings; in AsYouType mode a checked rich text box gets its misspelt words underlined in red as its text changes, a text box a red line under each.</summary>
 		public void SetSpellCheckerSettings(Control control, SpellCheckerSettings settings)
 		{
 			if (!this.settings.ContainsKey(control))
+			{
 				control.TextChanged += delegate { this.Underline(control); };
+				control.SizeChanged += delegate { this.Underline(control); };
+				// The text is laid out only after the handle is made.
+				control.HandleCreated += delegate { control.BeginInvoke((MethodInvoker)delegate { this.Underline(control); }); };
+			}
 			this.settings[control] = settings;
 			this.Underline(control);
 		}
@@ -220,6 +225,8 @@ namespace Infragistics.Win.UltraWinSpellChecker
 		{
 			RichTextBox box = control as RichTextBox;
 			SpellCheckerSettings settings = this.GetSpellCheckerSettings(control);
+			if (box == null && control is TextBoxBase)
+				this.MarkTextBox((TextBoxBase)control, this.Mode == SpellCheckingMode.AsYouType && settings != null && settings.SpellCheckingEnabled);
 			if (box == null || this.underlining || this.Mode != SpellCheckingMode.AsYouType || settings == null || !settings.SpellCheckingEnabled)
 				return;
 			this.underlining = true;
@@ -235,6 +242,26 @@ namespace Infragistics.Win.UltraWinSpellChecker
 			}
 			box.Select(start, length);
 			this.underlining = false;
+		}
+
+		/// <summary>A text box draws no text styles: a thin red panel on the box lies under each misspelt word it shows.</summary>
+		private void MarkTextBox(TextBoxBase box, bool check)
+		{
+			foreach (Control mark in System.Linq.Enumerable.ToList(System.Linq.Enumerable.Where(System.Linq.Enumerable.Cast<Control>(box.Controls), c => c.Tag == this)))
+			{
+				box.Controls.Remove(mark);
+				mark.Dispose();
+			}
+			if (!check || !box.IsHandleCreated)
+				return;
+			for (Error error = this.FindError(box.Text, 0); error != null; error = this.FindError(box.Text, error.EndIndex + 1))
+			{
+				System.Drawing.Point start = box.GetPositionFromCharIndex(error.StartIndex);
+				int width = TextRenderer.MeasureText(error.CheckedWord, box.Font, System.Drawing.Size.Empty, TextFormatFlags.NoPadding).Width;
+				int top = start.Y + box.Font.Height;
+				if (start.X >= 0 && start.X < box.ClientSize.Width && top >= 0 && top + 2 <= box.ClientSize.Height)
+					box.Controls.Add(new Panel { BackColor = System.Drawing.Color.Red, Bounds = new System.Drawing.Rectangle(start.X, top, width, 2), Tag = this });
+			}
 		}
 
 		/// <summary>Underlines again after the user dictionary or the ignored words changed.</summary>

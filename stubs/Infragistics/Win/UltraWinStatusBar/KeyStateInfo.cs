@@ -3,7 +3,8 @@ namespace Infragistics.Win.UltraWinStatusBar
 {
 	public class KeyStateInfo
 	{
-		public KeyState Key { get; set; }
+		/// <summary>The key the panel shows; NumLock unless set (designers write CapsLock out, so it is not the default).</summary>
+		public KeyState Key { get; set; } = KeyState.NumLock;
 		public KeyStateDisplayStyle DisplayStyle { get; set; }
 	}
 }

@@ -55,7 +55,10 @@ namespace Infragistics.Win.UltraWinStatusBar
 				UltraStatusPanel panel = this.panels[i];
 				if (!panel.Visible)
 					continue;
-				int text = TextRenderer.MeasureText(g, panel.DisplayText ?? string.Empty, this.Font).Width + 8;
+				// A key panel keeps its key name's width while the key is off; a progress or zoom panel has room for its control.
+				int text = TextRenderer.MeasureText(g, (panel.Style == PanelStyle.KeyState ? panel.KeyName : panel.DisplayText) ?? string.Empty, this.Font).Width + 8;
+				if (panel.StyleControl != null)
+					text += 100;
 				widths[i] = panel.SizingMode == PanelSizingMode.Automatic ? System.Math.Max(panel.Width, text) : panel.Width > 0 ? panel.Width : text;
 				if (panel.SizingMode == PanelSizingMode.Spring)
 					springs++;
@@ -75,13 +78,51 @@ namespace Infragistics.Win.UltraWinStatusBar
 			return places;
 		}
 
+		private readonly Timer keyTimer = new Timer { Interval = 250 };
+		private string keyStates;
+
+		/// <summary>While the bar is shown, the lock states of its key panels are looked at four times a second (a lock key may be pressed in any window); a change repaints the bar.</summary>
+		protected override void OnHandleCreated(System.EventArgs e)
+		{
+			base.OnHandleCreated(e);
+			this.keyTimer.Tick -= this.OnKeyTimerTick;
+			this.keyTimer.Tick += this.OnKeyTimerTick;
+			this.keyTimer.Start();
+		}
+
+		protected override void OnHandleDestroyed(System.EventArgs e)
+		{
+			this.keyTimer.Stop();
+			base.OnHandleDestroyed(e);
+		}
+
+		private void OnKeyTimerTick(object sender, System.EventArgs e)
+		{
+			System.Text.StringBuilder states = new System.Text.StringBuilder();
+			foreach (UltraStatusPanel panel in this.panels)
+				if (panel.Style == PanelStyle.KeyState && panel.Visible)
+					states.Append(panel.DisplayText).Append('|');
+			if (states.ToString() != this.keyStates)
+			{
+				this.keyStates = states.ToString();
+				this.Invalidate();
+			}
+		}
+
+		protected override void Dispose(bool disposing)
+		{
+			if (disposing)
+				this.keyTimer.Dispose();
+			base.Dispose(disposing);
+		}
+
 		protected override void OnResize(System.EventArgs e)
 		{
 			base.OnResize(e);
 			this.Invalidate();
 		}
 
-		/// <summary>Draws the bar's text and each panel sunken in its place: its text, or the control it holds (a Control panel) put there.</summary>
+		/// <summary>Draws the bar's text and each panel sunken in its place: its text, or the control it holds (a Control panel) put there; a progress or zoom panel shows its value, then its progress bar or slider.</summary>
 		protected override void OnPaint(PaintEventArgs e)
 		{
 			if (!this.Appearance.BackColor.IsEmpty)
@@ -96,13 +137,21 @@ namespace Infragistics.Win.UltraWinStatusBar
 				UltraStatusPanel panel = place.Item1;
 				Rectangle bounds = place.Item2;
 				ControlPaint.DrawBorder3D(e.Graphics, Rectangle.Inflate(bounds, -1, -1), Border3DStyle.SunkenOuter);
-				if (panel.Style == PanelStyle.Control && panel.Control != null)
+				Control hosted = panel.Style == PanelStyle.Control ? panel.Control : panel.StyleControl;
+				if (hosted != null)
 				{
 					Rectangle inside = Rectangle.Inflate(bounds, -2 - panel.Padding.Width, -2 - panel.Padding.Height);
-					if (panel.Control.Parent != this)
-						this.Controls.Add(panel.Control);
-					if (panel.Control.Bounds != inside)
-						panel.Control.Bounds = inside;
+					if (panel.Style != PanelStyle.Control)
+					{
+						int value = TextRenderer.MeasureText(e.Graphics, "400%", this.Font).Width + 4;
+						TextRenderer.DrawText(e.Graphics, panel.DisplayText, this.Font, new Rectangle(inside.X, bounds.Y, value, bounds.Height), fore,
+							TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.Right);
+						inside = new Rectangle(inside.X + value + 2, inside.Y, System.Math.Max(0, inside.Width - value - 2), inside.Height);
+					}
+					if (hosted.Parent != this)
+						this.Controls.Add(hosted);
+					if (hosted.Bounds != inside)
+						hosted.Bounds = inside;
 					continue;
 				}
 				TextRenderer.DrawText(e.Graphics, panel.DisplayText, this.Font, Rectangle.Inflate(bounds, -4, 0), fore,

@@ -25,7 +25,21 @@ namespace Infragistics.Win.UltraWinTabControl
 		}
 		public string Text { get; set; }
 		public UltraTabPageControl TabPage { get; set; }
-		public bool Visible { get; set; } = true;
+		private bool visible = true;
+
+		/// <summary>Whether the tab shows; hiding the selected tab selects another (its tab control decides).</summary>
+		public bool Visible
+		{
+			get { return this.visible; }
+			set
+			{
+				if (this.visible == value)
+					return;
+				this.visible = value;
+				if (this.TabControl != null)
+					this.TabControl.OnTabVisibleChanged(this);
+			}
+		}
 
 		/// <summary>The tab control's shared controls that this tab does not show.</summary>
 		public SharedControlsCollection ExcludedSharedControls { get; } = new SharedControlsCollection();

@@ -2,6 +2,7 @@
 using System;
 using System.ComponentModel;
 using System.Drawing;
+using System.Linq;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinTabControl
@@ -10,7 +11,16 @@ namespace Infragistics.Win.UltraWinTabControl
 	{
 		public System.Drawing.Size ImageSize { get; set; }
 		public System.Drawing.Color BackColorInternal { get; set; }
-		public Infragistics.Win.UltraWinTabs.TabLayoutStyle TabLayoutStyle { get; set; }
+		private Infragistics.Win.UltraWinTabs.TabLayoutStyle tabLayoutStyleValue;
+		public Infragistics.Win.UltraWinTabs.TabLayoutStyle TabLayoutStyle
+		{
+			get { return this.tabLayoutStyleValue; }
+			set
+			{
+				this.tabLayoutStyleValue = value;
+				this.OnHeaderChanged();
+			}
+		}
 		public Infragistics.Win.IUIElementDrawFilter DrawFilter { get; set; }
 		public System.Drawing.Size TabSize { get; set; }
 		public DefaultableBoolean UseHotTracking { get; set; }
@@ -35,7 +45,11 @@ namespace Infragistics.Win.UltraWinTabControl
 		/// <summary>Raised when the selected tab's page changes size with the control.</summary>
 		public event TabPageResizedEventHandler TabPageResized;
 
-		private const int HeaderHeight = 22;
+		/// <summary>The height of a tab (half as high again under touch metrics).</summary>
+		private int HeaderHeight
+		{
+			get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 22); }
+		}
 		private UltraTab selectedTab;
 
 		public UltraTabControl()
@@ -54,25 +68,97 @@ namespace Infragistics.Win.UltraWinTabControl
 		public Appearance ClientAreaAppearance { get; set; } = new Appearance();
 		/// <summary>The name of the style set of the loaded style library the control takes its look from.</summary>
 		public string StyleSetName { get; set; }
-		public UltraTabControlStyle Style { get; set; }
+		private UltraTabControlStyle styleValue;
+		public UltraTabControlStyle Style
+		{
+			get { return this.styleValue; }
+			set
+			{
+				this.styleValue = value;
+				this.OnHeaderChanged();
+			}
+		}
 		public TabPageMargins TabPageMargins { get; } = new TabPageMargins();
 		public ViewStyle ViewStyle { get; set; }
-		public DefaultableBoolean ShowTabListButton { get; set; }
-		public Infragistics.Win.UltraWinTabs.ScrollButtonTypes ScrollButtonTypes { get; set; }
-		public Infragistics.Win.UltraWinTabs.TabCloseButtonLocation CloseButtonLocation { get; set; }
+		private DefaultableBoolean showTabListButtonValue;
+		public DefaultableBoolean ShowTabListButton
+		{
+			get { return this.showTabListButtonValue; }
+			set
+			{
+				this.showTabListButtonValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		private Infragistics.Win.UltraWinTabs.ScrollButtonTypes scrollButtonTypesValue = Infragistics.Win.UltraWinTabs.ScrollButtonTypes.Default;
+		public Infragistics.Win.UltraWinTabs.ScrollButtonTypes ScrollButtonTypes
+		{
+			get { return this.scrollButtonTypesValue; }
+			set
+			{
+				this.scrollButtonTypesValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		private Infragistics.Win.UltraWinTabs.TabCloseButtonLocation closeButtonLocationValue;
+		public Infragistics.Win.UltraWinTabs.TabCloseButtonLocation CloseButtonLocation
+		{
+			get { return this.closeButtonLocationValue; }
+			set
+			{
+				this.closeButtonLocationValue = value;
+				this.OnHeaderChanged();
+			}
+		}
 		public Appearance Appearance { get; set; } = new Appearance();
 		public DefaultableInteger SpaceBeforeTabs { get; set; }
 		public Infragistics.Win.UltraWinTabs.TextOrientation TextOrientation { get; set; }
 
 		// Settings of the tab area and its buttons (the stand-in keeps what is set; it draws one row of captions).
 		public bool AllowTabMoving { get; set; }
-		public DefaultableInteger InterTabSpacing { get; set; }
+		private DefaultableInteger interTabSpacingValue;
+		public DefaultableInteger InterTabSpacing
+		{
+			get { return this.interTabSpacingValue; }
+			set
+			{
+				this.interTabSpacingValue = value;
+				this.OnHeaderChanged();
+			}
+		}
 		public Infragistics.Win.UltraWinTabs.ScrollArrowStyle ScrollArrowStyle { get; set; }
 		public UIElementButtonStyle ScrollButtonStyle { get; set; }
 		public Infragistics.Win.UltraWinTabs.TabCloseButtonAlignment TabCloseButtonAlignment { get; set; }
-		public Infragistics.Win.UltraWinTabs.TabCloseButtonVisibility TabCloseButtonVisibility { get; set; }
-		public int MinTabWidth { get; set; }
-		public int MaxTabWidth { get; set; }
+		private Infragistics.Win.UltraWinTabs.TabCloseButtonVisibility tabCloseButtonVisibilityValue;
+		public Infragistics.Win.UltraWinTabs.TabCloseButtonVisibility TabCloseButtonVisibility
+		{
+			get { return this.tabCloseButtonVisibilityValue; }
+			set
+			{
+				this.tabCloseButtonVisibilityValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		private int minTabWidthValue;
+		public int MinTabWidth
+		{
+			get { return this.minTabWidthValue; }
+			set
+			{
+				this.minTabWidthValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		private int maxTabWidthValue;
+		public int MaxTabWidth
+		{
+			get { return this.maxTabWidthValue; }
+			set
+			{
+				this.maxTabWidthValue = value;
+				this.OnHeaderChanged();
+			}
+		}
 		public NavigationStyle NavigationStyle { get; set; }
 		public Infragistics.Win.UltraWinTabs.MultiRowSelectionStyle MultiRowSelectionStyle { get; set; }
 		public Appearance ActiveTabAppearance { get; set; } = new Appearance();
@@ -135,6 +221,7 @@ namespace Infragistics.Win.UltraWinTabControl
 				}
 				UltraTab previous = this.selectedTab;
 				this.selectedTab = value;
+				this.EnsureTabVisible(value);
 				this.ShowSelectedPage();
 				this.Invalidate();
 				if (this.ActiveTabChanged != null)
@@ -172,10 +259,10 @@ namespace Infragistics.Win.UltraWinTabControl
 			{
 				if (tab.TabPage == null)
 					continue;
-				bool selected = tab == this.selectedTab;
+				bool selected = tab == this.selectedTab && tab.Visible;
 				if (selected)
 				{
-					tab.TabPage.Bounds = new Rectangle(1, this.TabRowsHeight + 1, Math.Max(0, this.Width - 2), Math.Max(0, this.Height - this.TabRowsHeight - 2));
+					tab.TabPage.Bounds = this.PageBounds;
 					tab.TabPage.BringToFront();
 					// The shared controls show on whichever page is selected.
 					foreach (Control shared in this.SharedControls)
@@ -198,29 +285,259 @@ namespace Infragistics.Win.UltraWinTabControl
 			}
 		}
 
-		/// <summary>The tab's caption bounds: one row, or with a multi-row layout style rows of TabsPerRow tabs (MultiRowTabsPerRow) or as many as fit.</summary>
-		private Rectangle GetTabRectangle(int index)
+		// The tab row: the visible tabs (a single row scrolls from its first shown tab; a multi-row layout style wraps
+		// them), then at the right end the scroll buttons, the tab list button and the header's close button. NotePage
+		// styles show no tab row: a strip over the page holds the selected tab's caption and the folded corners (ears)
+		// that turn to the previous and next tab.
+		private enum HeaderPart { Tab, New, First, PreviousPage, Previous, Thumb, Next, NextPage, Last, TabList, Close, LeftEar, RightEar }
+
+		private struct HeaderItem
 		{
+			public HeaderPart Part;
+			public UltraTab Tab;
+			public Rectangle Bounds;
+		}
+
+		/// <summary>A setting of the tab row changed: the page is placed again and the row repainted.</summary>
+		protected override void OnTabOrientationChanged()
+		{
+			this.OnHeaderChanged();
+		}
+
+		private void OnHeaderChanged()
+		{
+			this.ShowSelectedPage();
+			this.PerformLayout();
+			this.Invalidate();
+		}
+
+		private const int HeaderButtonWidth = 16;
+		private const int CloseGlyphWidth = 14;
+		private int firstTab;
+		private UltraTab hotTab;
+
+		private bool IsNotePage
+		{
+			get { return this.Style == UltraTabControlStyle.NotePage || this.Style == UltraTabControlStyle.NotePageFlat; }
+		}
+
+		private System.Collections.Generic.List<UltraTab> GetVisibleTabs()
+		{
+			System.Collections.Generic.List<UltraTab> visible = new System.Collections.Generic.List<UltraTab>();
+			foreach (UltraTab tab in this.Tabs)
+				if (tab.Visible)
+					visible.Add(tab);
+			return visible;
+		}
+
+		/// <summary>Whether the tabs carry a close button (CloseButtonLocation Tab, unless TabCloseButtonVisibility is Never).</summary>
+		private bool TabsHaveCloseButtons
+		{
+			get { return this.CloseButtonLocationResolved == Infragistics.Win.UltraWinTabs.TabCloseButtonLocation.Tab && this.TabCloseButtonVisibility != Infragistics.Win.UltraWinTabs.TabCloseButtonVisibility.Never; }
+		}
+
+		/// <summary>Where the close buttons show: as set, or for Default on the tabs when AllowTabClosing is on (else none).</summary>
+		private Infragistics.Win.UltraWinTabs.TabCloseButtonLocation CloseButtonLocationResolved
+		{
+			get
+			{
+				if (this.CloseButtonLocation != Infragistics.Win.UltraWinTabs.TabCloseButtonLocation.Default)
+					return this.CloseButtonLocation;
+				return this.AllowTabClosing ? Infragistics.Win.UltraWinTabs.TabCloseButtonLocation.Tab : Infragistics.Win.UltraWinTabs.TabCloseButtonLocation.None;
+			}
+		}
+
+		/// <summary>Whether the tab shows its close button now (TabCloseButtonVisibility: always, when selected, when under the mouse).</summary>
+		private bool ShowsCloseButton(UltraTab tab)
+		{
+			if (!this.TabsHaveCloseButtons)
+				return false;
+			bool selected = tab == this.selectedTab, hot = tab == this.hotTab;
+			switch (this.TabCloseButtonVisibility)
+			{
+				case Infragistics.Win.UltraWinTabs.TabCloseButtonVisibility.WhenSelected: return selected;
+				case Infragistics.Win.UltraWinTabs.TabCloseButtonVisibility.WhenHotTracked: return hot;
+				case Infragistics.Win.UltraWinTabs.TabCloseButtonVisibility.WhenSelectedOrHotTracked: return selected || hot;
+				default: return true;
+			}
+		}
+
+		/// <summary>Whether the shown tab has its close button now (not on a tab cut off at the end of the row).</summary>
+		private bool HasCloseButton(HeaderItem item)
+		{
+			return this.ShowsCloseButton(item.Tab) && (this.IsMultiRow || item.Bounds.Width >= this.GetTabWidth(item.Tab));
+		}
+
+		private int GetTabWidth(UltraTab tab)
+		{
+			int width = TextRenderer.MeasureText(tab.Text ?? string.Empty, this.Font).Width + 20 + (this.TabsHaveCloseButtons ? CloseGlyphWidth : 0);
+			if (this.MinTabWidth > 0)
+				width = Math.Max(width, this.MinTabWidth);
+			if (this.MaxTabWidth > 0)
+				width = Math.Min(width, this.MaxTabWidth);
+			return width;
+		}
+
+		/// <summary>The scroll buttons the types ask for, in their order along the row (Default: next and previous).</summary>
+		private System.Collections.Generic.List<HeaderPart> GetScrollParts()
+		{
+			Infragistics.Win.UltraWinTabs.ScrollButtonTypes types = this.ScrollButtonTypes;
+			if ((types & Infragistics.Win.UltraWinTabs.ScrollButtonTypes.Default) != 0)
+				types |= Infragistics.Win.UltraWinTabs.ScrollButtonTypes.NextPrevious;
+			System.Collections.Generic.List<HeaderPart> parts = new System.Collections.Generic.List<HeaderPart>();
+			bool firstLast = (types & Infragistics.Win.UltraWinTabs.ScrollButtonTypes.FirstLast) != 0;
+			bool page = (types & Infragistics.Win.UltraWinTabs.ScrollButtonTypes.NextPagePreviousPage) != 0;
+			bool step = (types & Infragistics.Win.UltraWinTabs.ScrollButtonTypes.NextPrevious) != 0;
+			if (firstLast) parts.Add(HeaderPart.First);
+			if (page) parts.Add(HeaderPart.PreviousPage);
+			if (step) parts.Add(HeaderPart.Previous);
+			if ((types & Infragistics.Win.UltraWinTabs.ScrollButtonTypes.Thumb) != 0) parts.Add(HeaderPart.Thumb);
+			if (step) parts.Add(HeaderPart.Next);
+			if (page) parts.Add(HeaderPart.NextPage);
+			if (firstLast) parts.Add(HeaderPart.Last);
+			return parts;
+		}
+
+		private bool TabsAtBottom
+		{
+			get { return this.TabOrientation == Infragistics.Win.UltraWinTabs.TabOrientation.BottomLeft || this.TabOrientation == Infragistics.Win.UltraWinTabs.TabOrientation.BottomRight; }
+		}
+
+		/// <summary>The tab row laid out as it shows: along the bottom for a bottom tab orientation.</summary>
+		private System.Collections.Generic.List<HeaderItem> GetHeaderLayout()
+		{
+			System.Collections.Generic.List<HeaderItem> items = this.LayOutHeader();
+			if (this.TabsAtBottom && !this.IsNotePage)
+			{
+				int offset = this.ClientSize.Height - this.TabRowsHeight;
+				for (int i = 0; i < items.Count; i++)
+				{
+					HeaderItem item = items[i];
+					item.Bounds.Offset(0, offset);
+					items[i] = item;
+				}
+			}
+			return items;
+		}
+
+		/// <summary>The tabs (a single row from the first tab scrolled to) and the buttons of the tab row, or the note-page strip
+		/// (none for the Wizard style, whose pages are turned by code).</summary>
+		private System.Collections.Generic.List<HeaderItem> LayOutHeader()
+		{
+			System.Collections.Generic.List<HeaderItem> items = new System.Collections.Generic.List<HeaderItem>();
+			System.Collections.Generic.List<UltraTab> visible = this.GetVisibleTabs();
+			if (this.Style == UltraTabControlStyle.Wizard)
+				return items;
+			if (this.IsNotePage)
+			{
+				int index = visible.IndexOf(this.selectedTab);
+				if (index > 0)
+					items.Add(new HeaderItem { Part = HeaderPart.LeftEar, Bounds = new Rectangle(0, 0, NotePageStripHeight, NotePageStripHeight) });
+				if (index < visible.Count - 1)
+					items.Add(new HeaderItem { Part = HeaderPart.RightEar, Bounds = new Rectangle(this.ClientSize.Width - NotePageStripHeight, 0, NotePageStripHeight, NotePageStripHeight) });
+				return items;
+			}
+			int[] widths = visible.ConvertAll(this.GetTabWidth).ToArray();
+			int spacing = this.InterTabSpacing.IsDefault ? 0 : this.InterTabSpacing.Value;
+			int total = 0;
+			foreach (int width in widths)
+				total += width + spacing;
+			// The buttons right of the tabs: the list and close buttons where asked, the scroll buttons while the tabs don't fit.
+			System.Collections.Generic.List<HeaderPart> buttons = new System.Collections.Generic.List<HeaderPart>();
+			if (this.ShowTabListButton == DefaultableBoolean.True)
+				buttons.Add(HeaderPart.TabList);
+			if (this.CloseButtonLocationResolved == Infragistics.Win.UltraWinTabs.TabCloseButtonLocation.HeaderArea)
+				buttons.Add(HeaderPart.Close);
+			int thumbWidth = this.ScrollTrackExtent > 0 ? this.ScrollTrackExtent : 60;
+			if (!this.IsMultiRow && this.ScrollButtons != Infragistics.Win.UltraWinTabs.TabScrollButtons.None)
+			{
+				System.Collections.Generic.List<HeaderPart> scroll = this.GetScrollParts();
+				int scrollWidth = 0;
+				foreach (HeaderPart part in scroll)
+					scrollWidth += part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth;
+				if (this.ScrollButtons == Infragistics.Win.UltraWinTabs.TabScrollButtons.Always || total > this.ClientSize.Width - buttons.Count * HeaderButtonWidth)
+					buttons.InsertRange(0, scroll);
+			}
+			int buttonsWidth = 0;
+			foreach (HeaderPart part in buttons)
+				buttonsWidth += part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth;
+			int area = Math.Max(0, this.ClientSize.Width - buttonsWidth - (buttonsWidth > 0 ? 2 : 0));
 			int x = 0, y = 0;
 			bool perRow = this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowTabsPerRow && this.TabsPerRow > 0;
-			for (int i = 0; ; i++)
+			if (this.IsMultiRow)
+				this.firstTab = 0;
+			else
+				this.firstTab = Math.Max(0, Math.Min(this.firstTab, this.GetLastFirstTab(widths, spacing, area)));
+			for (int i = this.firstTab; i < visible.Count; i++)
 			{
-				int width = perRow ? Math.Max(1, this.Width / this.TabsPerRow) : TextRenderer.MeasureText(this.Tabs[i].Text ?? string.Empty, this.Font).Width + 20;
-				if (this.IsMultiRow && i > 0 && (perRow ? i % this.TabsPerRow == 0 : x + width > this.Width))
+				int width = perRow ? Math.Max(1, area / this.TabsPerRow) : widths[i];
+				if (this.IsMultiRow && i > 0 && (perRow ? i % this.TabsPerRow == 0 : x + width > area))
 				{
 					x = 0;
 					y += HeaderHeight;
 				}
-				if (i == index)
-					return new Rectangle(x, y, width, HeaderHeight);
-				x += width;
+				if (!this.IsMultiRow && (x >= area || this.ShowPartialTabs == DefaultableBoolean.False && x > 0 && x + width > area))
+					break;
+				items.Add(new HeaderItem { Part = HeaderPart.Tab, Tab = visible[i], Bounds = new Rectangle(x, y, this.IsMultiRow ? width : Math.Min(width, area - x), HeaderHeight) });
+				x += width + spacing;
+			}
+			if (this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Default && this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Hidden && x + HeaderHeight + 2 <= Math.Max(area, this.IsMultiRow ? this.ClientSize.Width : 0))
+				items.Add(new HeaderItem { Part = HeaderPart.New, Bounds = new Rectangle(x + 2, y, HeaderHeight, HeaderHeight) });
+			int buttonX = this.ClientSize.Width - buttonsWidth;
+			foreach (HeaderPart part in buttons)
+			{
+				int width = part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth;
+				items.Add(new HeaderItem { Part = part, Bounds = new Rectangle(buttonX, 2, width, HeaderHeight - 4) });
+				buttonX += width;
+			}
+			return items;
+		}
+
+		/// <summary>The highest first tab of a single row: the one from which the rest of the tabs fit the area.</summary>
+		private int GetLastFirstTab(int[] widths, int spacing, int area)
+		{
+			int used = 0;
+			for (int i = widths.Length - 1; i >= 0; i--)
+			{
+				used += widths[i] + spacing;
+				if (used - spacing > area)
+					return Math.Min(widths.Length - 1, i + 1);
+			}
+			return 0;
+		}
+
+		private const int NotePageStripHeight = 18;
+
+		/// <summary>The page's bounds: the control less the tab rows (above it, or below for a bottom tab orientation), the
+		/// note-page strip, or nothing for the Wizard style.</summary>
+		internal Rectangle PageBounds
+		{
+			get
+			{
+				int rows = this.IsNotePage ? NotePageStripHeight : this.Style == UltraTabControlStyle.Wizard ? 0 : this.TabRowsHeight;
+				int top = this.TabsAtBottom && !this.IsNotePage ? 0 : rows;
+				return new Rectangle(1, top + 1, Math.Max(0, this.Width - 2), Math.Max(0, this.Height - rows - 2));
 			}
 		}
 
-		/// <summary>The height of the tab caption rows above the page.</summary>
+		/// <summary>The height of the tab caption rows beside the page.</summary>
 		private int TabRowsHeight
 		{
-			get { return this.IsMultiRow && this.Tabs.Count > 0 ? this.GetTabRectangle(this.Tabs.Count - 1).Bottom : HeaderHeight; }
+			get
+			{
+				int bottom = HeaderHeight;
+				foreach (HeaderItem item in this.LayOutHeader())
+					bottom = Math.Max(bottom, item.Bounds.Bottom);
+				return bottom;
+			}
+		}
+
+		/// <summary>A layout (touch metrics change the tabs' height) puts the selected page in its bounds again.</summary>
+		protected override void OnLayout(LayoutEventArgs e)
+		{
+			base.OnLayout(e);
+			if (this.selectedTab != null && this.selectedTab.TabPage != null && this.selectedTab.TabPage.Bounds != this.PageBounds)
+				this.selectedTab.TabPage.Bounds = this.PageBounds;
 		}
 
 		protected override void OnResize(EventArgs e)
@@ -234,39 +551,239 @@ namespace Infragistics.Win.UltraWinTabControl
 		protected override void OnPaint(PaintEventArgs e)
 		{
 			base.OnPaint(e);
-			for (int i = 0; i < this.Tabs.Count; i++)
+			if (this.IsNotePage)
 			{
-				Rectangle bounds = this.GetTabRectangle(i);
-				bool selected = this.Tabs[i] == this.selectedTab;
-				e.Graphics.FillRectangle(selected ? SystemBrushes.Window : SystemBrushes.Control, bounds);
-				e.Graphics.DrawRectangle(SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
-				TextRenderer.DrawText(e.Graphics, this.Tabs[i].Text, this.Font, bounds, this.ForeColor, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter);
+				// The note page: a raised border (none for NotePageFlat), the selected tab's caption, and folded corners.
+				if (this.Style == UltraTabControlStyle.NotePage)
+					ControlPaint.DrawBorder3D(e.Graphics, this.ClientRectangle, Border3DStyle.Raised);
+				if (this.selectedTab != null)
+					TextRenderer.DrawText(e.Graphics, this.selectedTab.Text, this.Font, new Rectangle(NotePageStripHeight, 0, Math.Max(0, this.ClientSize.Width - 2 * NotePageStripHeight), NotePageStripHeight), this.ForeColor, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
 			}
-			Rectangle newTabButton = this.NewTabButtonRectangle;
-			if (!newTabButton.IsEmpty)
+			foreach (HeaderItem item in this.GetHeaderLayout())
 			{
-				e.Graphics.DrawRectangle(SystemPens.ControlDark, newTabButton.X, newTabButton.Y, newTabButton.Width - 1, newTabButton.Height - 1);
-				TextRenderer.DrawText(e.Graphics, "+", this.Font, newTabButton, this.ForeColor, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter);
+				Rectangle bounds = item.Bounds;
+				switch (item.Part)
+				{
+					case HeaderPart.Tab:
+						bool selected = item.Tab == this.selectedTab;
+						e.Graphics.FillRectangle(selected ? SystemBrushes.Window : item.Tab == this.hotTab && this.UseHotTracking == DefaultableBoolean.True ? SystemBrushes.ControlLight : SystemBrushes.Control, bounds);
+						e.Graphics.DrawRectangle(SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
+						Rectangle textBounds = bounds;
+						if (this.TabsHaveCloseButtons)
+						{
+							textBounds.Width -= CloseGlyphWidth;
+							if (this.HasCloseButton(item))
+								DrawCross(e.Graphics, GetTabCloseBounds(bounds), this.ForeColor);
+						}
+						TextRenderer.DrawText(e.Graphics, item.Tab.Text, this.Font, textBounds, this.ForeColor, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
+						break;
+					case HeaderPart.New:
+						e.Graphics.DrawRectangle(SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
+						TextRenderer.DrawText(e.Graphics, "+", this.Font, bounds, this.ForeColor, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter);
+						break;
+					case HeaderPart.Thumb:
+						e.Graphics.FillRectangle(SystemBrushes.ControlLight, bounds);
+						e.Graphics.DrawRectangle(SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
+						ControlPaint.DrawButton(e.Graphics, this.GetThumbBounds(bounds), ButtonState.Normal);
+						break;
+					case HeaderPart.Close:
+						ControlPaint.DrawButton(e.Graphics, bounds, ButtonState.Normal);
+						DrawCross(e.Graphics, Rectangle.Inflate(bounds, -3, -3), this.ForeColor);
+						break;
+					case HeaderPart.TabList:
+						ControlPaint.DrawComboButton(e.Graphics, bounds, ButtonState.Normal);
+						break;
+					case HeaderPart.LeftEar:
+					case HeaderPart.RightEar:
+						// A folded corner: the triangle cut off the page's top corner.
+						Point[] fold = item.Part == HeaderPart.LeftEar
+							? new Point[] { new Point(bounds.Left, bounds.Bottom), new Point(bounds.Right, bounds.Top), new Point(bounds.Right, bounds.Bottom) }
+							: new Point[] { new Point(bounds.Left, bounds.Top), new Point(bounds.Right, bounds.Bottom), new Point(bounds.Left, bounds.Bottom) };
+						e.Graphics.FillPolygon(SystemBrushes.ControlLightLight, fold);
+						e.Graphics.DrawPolygon(SystemPens.ControlDark, fold);
+						break;
+					default:
+						ControlPaint.DrawButton(e.Graphics, bounds, ButtonState.Normal);
+						DrawScrollGlyph(e.Graphics, bounds, item.Part, this.ForeColor);
+						break;
+				}
 			}
+		}
+
+		private static Rectangle GetTabCloseBounds(Rectangle tabBounds)
+		{
+			return new Rectangle(tabBounds.Right - CloseGlyphWidth - 2, tabBounds.Y + (tabBounds.Height - CloseGlyphWidth) / 2 + 2, CloseGlyphWidth - 4, CloseGlyphWidth - 4);
+		}
+
+		/// <summary>A scroll button's arrow: one (next/previous), two (a page) or one against a bar (first/last).</summary>
+		private static void DrawScrollGlyph(Graphics graphics, Rectangle bounds, HeaderPart part, Color color)
+		{
+			bool back = part == HeaderPart.First || part == HeaderPart.PreviousPage || part == HeaderPart.Previous;
+			int direction = back ? -1 : 1;
+			int cx = bounds.X + bounds.Width / 2, cy = bounds.Y + bounds.Height / 2;
+			int[] offsets = part == HeaderPart.PreviousPage || part == HeaderPart.NextPage ? new int[] { -2, 2 } : new int[] { 0 };
+			using (SolidBrush brush = new SolidBrush(color))
+			{
+				foreach (int offset in offsets)
+				{
+					int tip = cx + offset + 2 * direction;
+					graphics.FillPolygon(brush, new Point[] { new Point(tip, cy), new Point(tip - 4 * direction, cy - 4), new Point(tip - 4 * direction, cy + 4) });
+				}
+				if (part == HeaderPart.First || part == HeaderPart.Last)
+					graphics.FillRectangle(brush, cx + 3 * direction - (back ? 1 : 0), cy - 4, 2, 9);
+			}
+		}
+
+		private static void DrawCross(Graphics graphics, Rectangle bounds, Color color)
+		{
+			using (Pen pen = new Pen(color, 2))
+			{
+				graphics.DrawLine(pen, bounds.Left, bounds.Top, bounds.Right, bounds.Bottom);
+				graphics.DrawLine(pen, bounds.Left, bounds.Bottom, bounds.Right, bounds.Top);
+			}
+		}
+
+		/// <summary>The thumb in the scroll track: as wide as the share of the tabs shown, placed by the first tab shown.</summary>
+		private Rectangle GetThumbBounds(Rectangle track)
+		{
+			int count = Math.Max(1, this.GetVisibleTabs().Count);
+			int shown = 0;
+			foreach (HeaderItem item in this.GetHeaderLayout())
+				if (item.Part == HeaderPart.Tab)
+					shown++;
+			int width = Math.Max(8, track.Width * Math.Max(1, shown) / count);
+			int x = count > shown ? (track.Width - width) * this.firstTab / Math.Max(1, count - shown) : 0;
+			return new Rectangle(track.X + Math.Min(x, track.Width - width), track.Y, width, track.Height);
+		}
+
+		/// <summary>Scrolls the single tab row to the first tab given (TabScrolling can cancel; TabScrolled follows).</summary>
+		private void ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType type, int firstTab)
+		{
+			TabScrollingEventArgs scrolling = new TabScrollingEventArgs(type);
+			if (this.TabScrolling != null)
+				this.TabScrolling(this, scrolling);
+			if (scrolling.Cancel)
+				return;
+			this.firstTab = Math.Max(0, firstTab);
+			this.ShowSelectedPage();
+			this.Invalidate();
+			if (this.TabScrolled != null)
+				this.TabScrolled(this, new TabScrolledEventArgs(type));
+		}
+
+		/// <summary>Scrolls the single tab row so that the tab shows whole (where it can).</summary>
+		private void EnsureTabVisible(UltraTab tab)
+		{
+			int index = this.GetVisibleTabs().IndexOf(tab);
+			if (index < 0 || this.IsMultiRow || this.IsNotePage)
+				return;
+			if (index < this.firstTab)
+				this.firstTab = index;
+			for (int guard = 0; guard < this.Tabs.Count; guard++)
+			{
+				System.Collections.Generic.List<HeaderItem> layout = this.GetHeaderLayout();
+				HeaderItem shown = layout.Find(item => item.Part == HeaderPart.Tab && item.Tab == tab);
+				if (shown.Tab != null && shown.Bounds.Width >= this.GetTabWidth(tab) || this.firstTab >= index)
+					break;
+				this.firstTab++;
+			}
+		}
+
+		/// <summary>Hides the tab (its close button); the next visible tab, else the one before, is selected in its place.</summary>
+		private void CloseTab(UltraTab tab)
+		{
+			if (tab != null)
+				tab.Visible = false;
+		}
+
+		/// <summary>Called when a tab is shown or hidden: a hidden selected tab hands the selection on.</summary>
+		internal void OnTabVisibleChanged(UltraTab tab)
+		{
+			if (tab == this.selectedTab && !tab.Visible)
+			{
+				System.Collections.Generic.List<UltraTab> tabs = new System.Collections.Generic.List<UltraTab>(this.Tabs);
+				int index = tabs.IndexOf(tab);
+				UltraTab next = tabs.Skip(index + 1).FirstOrDefault(t => t.Visible) ?? tabs.Take(index).LastOrDefault(t => t.Visible);
+				if (next != null)
+					this.SelectedTab = next;
+			}
+			this.ShowSelectedPage();
+			this.Invalidate();
+		}
+
+		/// <summary>The tab list menu while it is open.</summary>
+		private ContextMenuStrip tabListMenu;
+
+		/// <summary>A menu of the visible tabs under the tab list button; a pick selects the tab.</summary>
+		private void ShowTabList(Rectangle button)
+		{
+			ContextMenuStrip menu = this.tabListMenu = new ContextMenuStrip();
+			foreach (UltraTab tab in this.GetVisibleTabs())
+			{
+				UltraTab picked = tab;
+				ToolStripMenuItem item = new ToolStripMenuItem(tab.Text) { Checked = tab == this.selectedTab };
+				item.Click += (sender, args) => this.SelectedTab = picked;
+				menu.Items.Add(item);
+			}
+			menu.Closed += (sender, args) =>
+			{
+				this.tabListMenu = null;
+				this.BeginInvoke(new Action(menu.Dispose));
+			};
+			menu.Show(this, new Point(button.Left, button.Bottom));
 		}
 
 		public event AfterNewTabButtonClickedEventHandler AfterNewTabButtonClicked;
 		public Infragistics.Win.UltraWinTabs.NewTabButtonLocation NewTabButtonLocation { get; set; }
-		public bool AllowTabClosing { get; set; }
-		public Infragistics.Win.UltraWinTabs.TabScrollButtons ScrollButtons { get; set; }
-		public int ScrollTrackExtent { get; set; }
-		public DefaultableBoolean ShowPartialTabs { get; set; }
+		private bool allowTabClosing;
 
-		/// <summary>The new tab button, after the last tab, where the location shows one (else empty).</summary>
+		/// <summary>Whether tabs may be closed where the close button location is left at Default (their close buttons then show).</summary>
+		public bool AllowTabClosing
+		{
+			get { return this.allowTabClosing; }
+			set
+			{
+				this.allowTabClosing = value;
+				this.OnHeaderChanged();
+			}
+		}
+		private Infragistics.Win.UltraWinTabs.TabScrollButtons scrollButtonsValue;
+		public Infragistics.Win.UltraWinTabs.TabScrollButtons ScrollButtons
+		{
+			get { return this.scrollButtonsValue; }
+			set
+			{
+				this.scrollButtonsValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		private int scrollTrackExtentValue;
+		public int ScrollTrackExtent
+		{
+			get { return this.scrollTrackExtentValue; }
+			set
+			{
+				this.scrollTrackExtentValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		private DefaultableBoolean showPartialTabs;
+
+		/// <summary>Whether a tab cut off at the end of a single row shows (False: the row ends with the last whole tab).</summary>
+		public DefaultableBoolean ShowPartialTabs
+		{
+			get { return this.showPartialTabs; }
+			set
+			{
+				this.showPartialTabs = value;
+				this.OnHeaderChanged();
+			}
+		}
+
+		/// <summary>The new tab button, after the last tab shown, where the location shows one (else empty).</summary>
 		private Rectangle NewTabButtonRectangle
 		{
-			get
-			{
-				if (this.NewTabButtonLocation == Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Default || this.NewTabButtonLocation == Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Hidden)
-					return Rectangle.Empty;
-				int x = this.Tabs.Count == 0 ? 0 : this.GetTabRectangle(this.Tabs.Count - 1).Right;
-				return new Rectangle(x + 2, 0, HeaderHeight, HeaderHeight);
-			}
+			get { return this.GetHeaderLayout().Find(item => item.Part == HeaderPart.New).Bounds; }
 		}
 
 		/// <summary>What a click on the new tab button does: adds a tab, selects it and raises AfterNewTabButtonClicked.</summary>
@@ -279,15 +796,91 @@ namespace Infragistics.Win.UltraWinTabControl
 			this.Invalidate();
 		}
 
+		/// <summary>A click on a tab selects it (on its close button: closes it); on a scroll button scrolls the tab row
+		/// (by a tab, a page of tabs, to the first or last, or to the thumb track's point); on the tab list button lists
+		/// the tabs; on the header's close button closes the selected tab; on a note page's ear turns to the previous or
+		/// next tab; on the new tab button adds a tab.</summary>
 		protected override void OnMouseDown(MouseEventArgs e)
 		{
 			base.OnMouseDown(e);
-			if (this.NewTabButtonRectangle.Contains(e.Location))
-				this.OnNewTabButtonClick();
-			for (int i = 0; i < this.Tabs.Count; i++)
+			if (e.Button != MouseButtons.Left)
+				return;
+			System.Collections.Generic.List<UltraTab> visible = this.GetVisibleTabs();
+			System.Collections.Generic.List<HeaderItem> layout = this.GetHeaderLayout();
+			int page = Math.Max(1, layout.Count(item => item.Part == HeaderPart.Tab) - 1);
+			int selectedIndex = visible.IndexOf(this.selectedTab);
+			foreach (HeaderItem item in layout)
 			{
-				if (this.GetTabRectangle(i).Contains(e.Location))
-					this.SelectedTab = this.Tabs[i];
+				if (!item.Bounds.Contains(e.Location))
+					continue;
+				switch (item.Part)
+				{
+					case HeaderPart.Tab:
+						if (this.HasCloseButton(item) && GetTabCloseBounds(item.Bounds).Contains(e.Location))
+							this.CloseTab(item.Tab);
+						else
+							this.SelectedTab = item.Tab;
+						break;
+					case HeaderPart.New:
+						this.OnNewTabButtonClick();
+						break;
+					case HeaderPart.First:
+						this.ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType.First, 0);
+						break;
+					case HeaderPart.PreviousPage:
+						this.ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType.PreviousPage, this.firstTab - page);
+						break;
+					case HeaderPart.Previous:
+						this.ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType.Previous, this.firstTab - 1);
+						break;
+					case HeaderPart.Next:
+						this.ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType.Next, this.firstTab + 1);
+						break;
+					case HeaderPart.NextPage:
+						this.ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType.NextPage, this.firstTab + page);
+						break;
+					case HeaderPart.Last:
+						this.ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType.Last, visible.Count);
+						break;
+					case HeaderPart.Thumb:
+						this.ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType.ThumbPosition, (e.X - item.Bounds.X) * visible.Count / Math.Max(1, item.Bounds.Width));
+						break;
+					case HeaderPart.TabList:
+						this.ShowTabList(item.Bounds);
+						break;
+					case HeaderPart.Close:
+						this.CloseTab(this.selectedTab);
+						break;
+					case HeaderPart.LeftEar:
+						this.SelectedTab = visible[selectedIndex - 1];
+						break;
+					case HeaderPart.RightEar:
+						this.SelectedTab = visible[selectedIndex + 1];
+						break;
+				}
+				return;
+			}
+		}
+
+		/// <summary>The tab under the mouse is hot tracked (its close button shows where the visibility asks).</summary>
+		protected override void OnMouseMove(MouseEventArgs e)
+		{
+			base.OnMouseMove(e);
+			HeaderItem hot = this.GetHeaderLayout().Find(item => item.Part == HeaderPart.Tab && item.Bounds.Contains(e.Location));
+			if (hot.Tab != this.hotTab)
+			{
+				this.hotTab = hot.Tab;
+				this.Invalidate();
+			}
+		}
+
+		protected override void OnMouseLeave(EventArgs e)
+		{
+			base.OnMouseLeave(e);
+			if (this.hotTab != null)
+			{
+				this.hotTab = null;
+				this.Invalidate();
 			}
 		}
 
@@ -311,7 +904,16 @@ namespace Infragistics.Win.UltraWinTabControl
 			this.ShowSelectedPage();
 		}
 
-		public int TabsPerRow { get; set; }
+		private int tabsPerRowValue;
+		public int TabsPerRow
+		{
+			get { return this.tabsPerRowValue; }
+			set
+			{
+				this.tabsPerRowValue = value;
+				this.OnHeaderChanged();
+			}
+		}
 		public int MaxVisibleTabRows { get; set; }
 		public DefaultableInteger InterRowSpacing { get; set; }
 		public System.Drawing.Size TabPadding { get; set; }

@@ -17,7 +17,23 @@ namespace Infragistics.Win.UltraWinTabControl
 		/// <summary>The style the control is drawn in.</summary>
 		public abstract UltraTabControlStyle StyleResolved { get; }
 
-		public TabOrientation TabOrientation { get; set; }
+		private TabOrientation tabOrientation;
+
+		/// <summary>The side the tabs show on; a change lays the control out again.</summary>
+		public TabOrientation TabOrientation
+		{
+			get { return this.tabOrientation; }
+			set
+			{
+				this.tabOrientation = value;
+				this.OnTabOrientationChanged();
+			}
+		}
+
+		protected virtual void OnTabOrientationChanged()
+		{
+			this.Invalidate();
+		}
 
 		/// <summary>Blank 10 by 10 images until set.</summary>
 		public Image NotePageEarMarkTopLeft { get; set; } = new Bitmap(10, 10);

@@ -7,5 +7,14 @@ namespace Infragistics.Win.UltraWinTabControl
 	{
 		/// <summary>The tab whose page this is (set when the page is given to a tab).</summary>
 		public UltraTab Tab { get; internal set; }
+
+		private DockStyle dock;
+
+		/// <summary>Kept as set (designers write Fill) but not applied: the tab control puts its page beside the tab row itself.</summary>
+		public override DockStyle Dock
+		{
+			get { return this.dock; }
+			set { this.dock = value; }
+		}
 	}
 }

@@ -71,7 +71,7 @@ namespace Infragistics.Win.UltraWinTabControl
 		{
 			base.OnLayout(e);
 			if (this.SharedControlsPage != null)
-				this.SharedControlsPage.Bounds = new Rectangle(1, HeaderHeight + 1, Math.Max(0, this.Width - 2), Math.Max(0, this.Height - HeaderHeight - 2));
+				this.SharedControlsPage.Bounds = this.PageBounds;
 		}
 	}
 }

@@ -12,5 +12,11 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 
 		/// <summary>The tabs the group shows.</summary>
 		public MdiTabsCollection Tabs { get; } = new MdiTabsCollection();
+
+		/// <summary>The tab whose form the group shows in front of its other tabs' forms.</summary>
+		internal MdiTab SelectedTab { get; set; }
+
+		/// <summary>The group's width (side by side) or height (one under another) in pixels; 0 until laid out.</summary>
+		internal int Extent { get; set; }
 	}
 }

@@ -13,8 +13,14 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		/// <summary>Adds the tab at the end; a tab's Index is kept at its place here.</summary>
 		internal void Add(MdiTab tab)
 		{
-			tab.Index = this.Items.Count;
-			this.Items.Add(tab);
+			this.Insert(this.Items.Count, tab);
+		}
+
+		internal void Insert(int index, MdiTab tab)
+		{
+			this.Items.Insert(index, tab);
+			for (int i = 0; i < this.Items.Count; i++)
+				this.Items[i].Index = i;
 		}
 
 		internal bool Remove(MdiTab tab)

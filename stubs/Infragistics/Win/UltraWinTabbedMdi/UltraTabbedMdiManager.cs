@@ -1,5 +1,7 @@
-// Stand-in for the vendor control library (not its code): a tabbed MDI manager (keeps its settings and a tab model: a tab per MDI child in a group; the MDI children stay ordinary MDI windows).
+// Stand-in for the vendor control library (not its code): a tabbed MDI manager (keeps its settings and a tab model: a tab per MDI child in a group; while Enabled, each group shows as a tab strip over the MDI client with its forms borderless under it, the selected tab's form in front).
 using System.ComponentModel;
+using System.Collections.Generic;
+using System.Drawing;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinTabbedMdi
@@ -19,12 +21,16 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		{
 			if (this.PropertyChanged != null)
 				this.PropertyChanged(this, new PropertyChangedEventArgs(new Infragistics.Shared.PropChangeInfo(this, propId)));
+			this.LayoutTabs();
 		}
 		public UltraTabbedMdiManager()
 		{
+			this.HookSettings(this.TabSettings);
+			this.TabGroupSettings.SubObjectPropChanged += this.OnSettingsChanged;
+			this.TabGroupSettings.TabAreaAppearance.Changed += this.OnAppearanceChanged;
 		}
 
-		public UltraTabbedMdiManager(IContainer container)
+		public UltraTabbedMdiManager(IContainer container) : this()
 		{
 			if (container != null)
 				container.Add(this);
@@ -46,8 +52,14 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			}
 		}
 
-		/// <summary>Whether the MDI children are shown as tabs.</summary>
-		public bool Enabled { get; set; } = true;
+		private bool enabled = true;
+
+		/// <summary>Whether the MDI children are shown as tabs (off: the strips go and the forms get their borders back).</summary>
+		public bool Enabled
+		{
+			get { return this.enabled; }
+			set { this.enabled = value; this.LayoutTabs(); }
+		}
 
 		public event StoreTabEventHandler StoreTab;
 		public event RestoreTabEventHandler RestoreTab;
@@ -115,7 +127,14 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 				tab.Form = args.Form;
 			}
 		}
-		public ViewStyle ViewStyle { get; set; }
+		private ViewStyle viewStyle;
+
+		/// <summary>The look of the tab strips.</summary>
+		public ViewStyle ViewStyle
+		{
+			get { return this.viewStyle; }
+			set { this.viewStyle = value; this.InvalidateStrips(); }
+		}
 		public DefaultableBoolean AllowNestedTabGroups { get; set; }
 
 		private bool allowHorizontalTabGroups = true;
@@ -271,6 +290,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		{
 			if (this.updateCount > 0)
 				this.updateCount--;
+			this.LayoutTabs();
 		}
 
 		/// <summary>The tab of an MDI child form (none for a form the manager keeps no tab for).</summary>
@@ -329,10 +349,12 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			{
 				this.mdiClient.ControlAdded -= this.OnClientControlAdded;
 				this.mdiClient.ControlRemoved -= this.OnClientControlRemoved;
+				this.mdiClient.Resize -= this.OnClientResize;
 				this.mdiClient = null;
 			}
 			foreach (MdiTab tab in this.tabs.ToArray())
 				this.UnhookForm(tab.Form);
+			this.RemoveStrips();
 		}
 
 		private void HookClient(MdiClient client)
@@ -342,6 +364,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			this.mdiClient = client;
 			client.ControlAdded += this.OnClientControlAdded;
 			client.ControlRemoved += this.OnClientControlRemoved;
+			client.Resize += this.OnClientResize;
 			foreach (Control control in client.Controls)
 				if (control is Form)
 					this.AddTab((Form)control);
@@ -398,6 +421,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			MdiTab tab = this.TabFromForm((Form)sender);
 			if (tab != null)
 				tab.TextResolved = tab.Form.Text;
+			this.InvalidateStrips();
 		}
 
 		private void OnChildVisibleChanged(object sender, System.EventArgs e)
@@ -415,6 +439,15 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		private void OnMdiChildActivate(object sender, System.EventArgs e)
 		{
 			MdiTab tab = this.ActiveTab;
+			// The active form's tab is its group's selected tab, scrolled into view; the strips draw the active tab bold.
+			if (tab != null && tab.TabGroup != null)
+			{
+				tab.TabGroup.SelectedTab = tab;
+				MdiTabGroupStrip strip;
+				if (this.strips.TryGetValue(tab.TabGroup, out strip))
+					strip.EnsureVisible(tab);
+			}
+			this.InvalidateStrips();
 			if (tab == null || tab == this.lastActivatedTab)
 				return;
 			this.lastActivatedTab = tab;
@@ -433,6 +466,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 				return;
 			MdiTab tab = new MdiTab { Form = form, TextResolved = form.Text, Manager = this };
 			this.tabs.Add(tab);
+			this.HookSettings(tab.Settings);
 			form.VisibleChanged += this.OnChildVisibleChanged;
 			form.TextChanged += this.OnChildTextChanged;
 			form.FormClosing += this.OnChildFormClosing;
@@ -453,20 +487,45 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 				return;
 			this.UnhookForm(form);
 			this.tabs.Remove(tab);
-			if (this.lastActivatedTab == tab)
+			this.borderStyles.Remove(form);
+			bool wasActive = this.lastActivatedTab == tab;
+			if (wasActive)
 				this.lastActivatedTab = null;
-			MdiTabGroup group = tab.TabGroup;
-			if (group != null)
-			{
-				group.Tabs.Remove(tab);
-				tab.TabGroup = null;
-				this.RemoveGroupIfEmpty(group);
-			}
+			MdiTab next = null;
+			if (tab.TabGroup != null)
+				next = this.LeaveGroup(tab);
 			else
 				this.HiddenTabs.Remove(tab);
 			if (this.TabClosed != null && !this.IsParentGoing())
 				this.TabClosed(this, new MdiTabEventArgs(tab));
 			this.NotifyPropChange(TabbedMdiPropertyIds.Tabs);
+			if (wasActive && !this.IsParentGoing())
+				this.ActivateTab(next);
+		}
+
+		/// <summary>Takes the tab out of its group (a group left empty goes); the group selects the tab next to it, which is returned.</summary>
+		private MdiTab LeaveGroup(MdiTab tab)
+		{
+			MdiTabGroup group = tab.TabGroup;
+			int index = tab.Index;
+			group.Tabs.Remove(tab);
+			tab.TabGroup = null;
+			MdiTab next = group.Tabs.Count > 0 ? group.Tabs[System.Math.Min(index, group.Tabs.Count - 1)] : null;
+			if (group.SelectedTab == tab)
+				group.SelectedTab = next;
+			this.RemoveGroupIfEmpty(group);
+			return next;
+		}
+
+		/// <summary>Activates the tab's form (the tab of a closed or hidden active form that takes its place).</summary>
+		private void ActivateTab(MdiTab tab)
+		{
+			if (tab == null || !tab.Form.Visible)
+				return;
+			tab.Form.Activate();
+			// Mono raises no MdiChildActivate for a child it already made the active one.
+			if (this.lastActivatedTab != tab)
+				this.OnMdiChildActivate(this, System.EventArgs.Empty);
 		}
 
 		private bool IsParentGoing()
@@ -485,6 +544,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			this.HiddenTabs.Remove(tab);
 			group.Tabs.Add(tab);
 			tab.TabGroup = group;
+			group.SelectedTab = tab;
 			if (this.TabDisplayed != null)
 				this.TabDisplayed(this, new MdiTabEventArgs(tab));
 			this.NotifyPropChange(TabbedMdiPropertyIds.Tabs);
@@ -492,17 +552,19 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 
 		private void HideTab(MdiTab tab)
 		{
-			MdiTabGroup group = tab.TabGroup;
-			group.Tabs.Remove(tab);
-			tab.TabGroup = null;
+			MdiTab next = this.LeaveGroup(tab);
 			this.HiddenTabs.Add(tab);
-			this.RemoveGroupIfEmpty(group);
 			this.NotifyPropChange(TabbedMdiPropertyIds.Tabs);
+			if (this.lastActivatedTab == tab)
+				this.ActivateTab(next);
 		}
 
 		private MdiTabGroup CreateGroup(int index)
 		{
 			MdiTabGroup group = new MdiTabGroup();
+			this.HookSettings(group.TabSettings);
+			group.Settings.SubObjectPropChanged += this.OnSettingsChanged;
+			group.Settings.TabAreaAppearance.Changed += this.OnAppearanceChanged;
 			this.TabGroups.Insert(index, group);
 			if (this.InitializeTabGroup != null)
 				this.InitializeTabGroup(this, new MdiTabGroupEventArgs(group));
@@ -517,13 +579,17 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			this.NotifyPropChange(TabbedMdiPropertyIds.TabGroups);
 		}
 
-		private void MoveTab(MdiTab tab, MdiTabGroup target)
+		/// <summary>Moves the tab to the index of the target group (its own group: to another place there); the target selects it when it is the active tab.</summary>
+		private void MoveTab(MdiTab tab, MdiTabGroup target, int index = int.MaxValue)
 		{
-			MdiTabGroup source = tab.TabGroup;
-			source.Tabs.Remove(tab);
-			target.Tabs.Add(tab);
+			if (target == tab.TabGroup)
+				target.Tabs.Remove(tab);
+			else
+				this.LeaveGroup(tab);
+			target.Tabs.Insert(System.Math.Min(index, target.Tabs.Count), tab);
 			tab.TabGroup = target;
-			this.RemoveGroupIfEmpty(source);
+			if (target.SelectedTab == null || this.mdiParent != null && tab.Form == this.mdiParent.ActiveMdiChild)
+				target.SelectedTab = tab;
 			if (this.TabMoved != null)
 				this.TabMoved(this, new MdiTabEventArgs(tab));
 			this.NotifyPropChange(TabbedMdiPropertyIds.Tabs);
@@ -583,6 +649,411 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		}
 
 		#endregion // Tab model
+
+		#region Tab strips
+
+		private readonly Dictionary<MdiTabGroup, MdiTabGroupStrip> strips = new Dictionary<MdiTabGroup, MdiTabGroupStrip>();
+		private readonly List<MdiTabGroupSplitter> splitters = new List<MdiTabGroupSplitter>();
+		/// <summary>Strips of groups that went, hidden for the next new group (a strip disposed under the pointer leaves Mono a dead window).</summary>
+		private readonly List<MdiTabGroupStrip> spareStrips = new List<MdiTabGroupStrip>();
+		/// <summary>The forms shown borderless under a tab strip, with the border style and bounds they had.</summary>
+		private readonly Dictionary<Form, KeyValuePair<FormBorderStyle, Rectangle>> borderStyles = new Dictionary<Form, KeyValuePair<FormBorderStyle, Rectangle>>();
+		private bool layingOut;
+
+		private void HookSettings(MdiTabSettings settings)
+		{
+			settings.SubObjectPropChanged += this.OnSettingsChanged;
+			foreach (Appearance appearance in new[] { settings.TabAppearance, settings.ActiveTabAppearance, settings.SelectedTabAppearance, settings.HotTrackTabAppearance })
+				appearance.Changed += this.OnAppearanceChanged;
+		}
+
+		private void OnSettingsChanged(Infragistics.Shared.PropChangeInfo propChange)
+		{
+			this.LayoutTabs();
+		}
+
+		private void OnAppearanceChanged(object sender, System.EventArgs e)
+		{
+			this.InvalidateStrips();
+		}
+
+		private void OnClientResize(object sender, System.EventArgs e)
+		{
+			this.LayoutTabs();
+		}
+
+		private void InvalidateStrips()
+		{
+			foreach (MdiTabGroupStrip strip in this.strips.Values)
+				strip.Invalidate();
+		}
+
+		private void RemoveStrips()
+		{
+			List<Control> controls = new List<Control>(this.strips.Values);
+			controls.AddRange(this.spareStrips);
+			controls.AddRange(this.splitters);
+			foreach (Control control in controls)
+			{
+				if (control.Parent != null)
+					control.Parent.Controls.Remove(control);
+				control.Dispose();
+			}
+			this.strips.Clear();
+			this.spareStrips.Clear();
+			this.splitters.Clear();
+		}
+
+		/// <summary>
+		/// Lays the groups out over the MDI client, one under another (Orientation Horizontal) or side by side (Vertical), each as
+		/// long as its extent with a splitter between: the group's tab strip on the parent form over the client's edge of the group,
+		/// its forms borderless in the rest, the selected tab's form in front of the others.
+		/// </summary>
+		private void LayoutTabs()
+		{
+			if (this.mdiParent == null || this.mdiClient == null || this.IsUpdating || this.layingOut || this.mdiParent.IsDisposed || this.mdiParent.Disposing)
+				return;
+			this.layingOut = true;
+			try
+			{
+				if (!this.Enabled)
+				{
+					this.RemoveStrips();
+					foreach (KeyValuePair<Form, KeyValuePair<FormBorderStyle, Rectangle>> pair in this.borderStyles)
+						if (!pair.Key.IsDisposed)
+						{
+							pair.Key.FormBorderStyle = pair.Value.Key;
+							pair.Key.Bounds = pair.Value.Value;
+						}
+					this.borderStyles.Clear();
+					return;
+				}
+				foreach (MdiTabGroup group in new List<MdiTabGroup>(this.strips.Keys))
+					if (!this.TabGroups.Contains(group))
+					{
+						this.strips[group].Visible = false;
+						this.spareStrips.Add(this.strips[group]);
+						this.strips.Remove(group);
+					}
+				int count = this.TabGroups.Count, splitterWidth = System.Math.Max(0, this.SplitterWidth);
+				for (int i = System.Math.Max(0, count - 1); i < this.splitters.Count; i++)
+					this.splitters[i].Visible = false;
+				Rectangle client = this.mdiClient.ClientRectangle;
+				if (count == 0 || client.Width <= 0 || client.Height <= 0)
+					return;
+				int border = (this.mdiClient.Width - client.Width) / 2;
+				Point origin = new Point(this.mdiClient.Left + border, this.mdiClient.Top + border);
+				bool sideBySide = this.Orientation == Orientation.Vertical;
+				this.FitExtents((sideBySide ? client.Width : client.Height) - splitterWidth * (count - 1));
+				int position = 0;
+				for (int i = 0; i < count; i++)
+				{
+					MdiTabGroup group = this.TabGroups[i];
+					Rectangle bounds = sideBySide ? new Rectangle(position, 0, group.Extent, client.Height) : new Rectangle(0, position, client.Width, group.Extent);
+					MdiTabGroupStrip strip;
+					bool added = !this.strips.TryGetValue(group, out strip);
+					if (added && this.spareStrips.Count > 0)
+					{
+						this.strips[group] = strip = this.spareStrips[this.spareStrips.Count - 1];
+						this.spareStrips.Remove(strip);
+						strip.Group = group;
+						strip.Visible = true;
+					}
+					else if (added)
+					{
+						this.strips[group] = strip = new MdiTabGroupStrip(this, group);
+						this.mdiParent.Controls.Add(strip);
+					}
+					int height = System.Math.Min(strip.PreferredHeight, bounds.Height);
+					Rectangle stripBounds = new Rectangle(bounds.X, strip.AtBottom ? bounds.Bottom - height : bounds.Y, bounds.Width, height);
+					Rectangle content = new Rectangle(bounds.X, strip.AtBottom ? bounds.Y : bounds.Y + height, bounds.Width, bounds.Height - height);
+					stripBounds.Offset(origin);
+					strip.Bounds = stripBounds;
+					strip.BringToFront();
+					strip.Invalidate();
+					foreach (MdiTab tab in group.Tabs)
+					{
+						Form form = tab.Form;
+						if (!this.borderStyles.ContainsKey(form))
+							this.borderStyles[form] = new KeyValuePair<FormBorderStyle, Rectangle>(form.FormBorderStyle, form.Bounds);
+						if (form.WindowState != FormWindowState.Normal)
+							form.WindowState = FormWindowState.Normal;
+						if (form.FormBorderStyle != FormBorderStyle.None)
+							form.FormBorderStyle = FormBorderStyle.None;
+						form.Bounds = content;
+					}
+					if (group.SelectedTab == null || group.SelectedTab.TabGroup != group)
+						group.SelectedTab = group.Tabs.Count > 0 ? group.Tabs[0] : null;
+					this.BringForward(group);
+					if (added)
+						strip.EnsureVisible(group.SelectedTab);
+					if (i < count - 1)
+					{
+						if (this.splitters.Count <= i)
+						{
+							this.splitters.Add(new MdiTabGroupSplitter(this));
+							this.mdiParent.Controls.Add(this.splitters[i]);
+						}
+						MdiTabGroupSplitter splitter = this.splitters[i];
+						splitter.Group = group;
+						splitter.Upright = sideBySide;
+						Rectangle splitterBounds = sideBySide ? new Rectangle(bounds.Right, 0, splitterWidth, client.Height) : new Rectangle(0, bounds.Bottom, client.Width, splitterWidth);
+						splitterBounds.Offset(origin);
+						splitter.Bounds = splitterBounds;
+						splitter.Visible = splitterWidth > 0;
+						splitter.BringToFront();
+					}
+					position += group.Extent + splitterWidth;
+				}
+			}
+			finally
+			{
+				this.layingOut = false;
+			}
+		}
+
+		/// <summary>Gives the groups extents that fill the length: equal shares while a group has none yet, else their extents scaled.</summary>
+		private void FitExtents(int length)
+		{
+			int sum = 0;
+			bool unset = false;
+			foreach (MdiTabGroup group in this.TabGroups)
+			{
+				unset |= group.Extent <= 0;
+				sum += group.Extent;
+			}
+			int left = length;
+			for (int i = 0; i < this.TabGroups.Count; i++)
+			{
+				MdiTabGroup group = this.TabGroups[i];
+				int extent = i == this.TabGroups.Count - 1 ? left : unset ? length / this.TabGroups.Count : (int)((long)group.Extent * length / sum);
+				group.Extent = System.Math.Max(0, extent);
+				left -= group.Extent;
+			}
+		}
+
+		/// <summary>
+		/// Puts the group's selected form in front of the group's other forms. Mono takes the first MDI child as the active one, so
+		/// a form goes only as far forward as the group's first form; where that is the active form, the selected one is activated.
+		/// </summary>
+		private void BringForward(MdiTabGroup group)
+		{
+			MdiTab selected = group.SelectedTab;
+			if (selected == null || !selected.Form.Visible)
+				return;
+			Control.ControlCollection controls = this.mdiClient.Controls;
+			int index = controls.GetChildIndex(selected.Form, false), top = index;
+			foreach (MdiTab tab in group.Tabs)
+			{
+				int at = controls.GetChildIndex(tab.Form, false);
+				if (at >= 0 && at < top)
+					top = at;
+			}
+			if (top == index)
+				return;
+			if (top == 0)
+				this.ActivateTab(selected);
+			else
+				controls.SetChildIndex(selected.Form, top);
+		}
+
+		/// <summary>A setting of the tab: its own, else its group's tab settings', else the manager's.</summary>
+		internal T ResolveTabSetting<T>(MdiTab tab, System.Func<MdiTabSettings, T> setting)
+		{
+			return MdiTabGroupStrip.Pick(setting(tab.Settings), tab.TabGroup != null ? setting(tab.TabGroup.TabSettings) : default(T), setting(this.TabSettings));
+		}
+
+		/// <summary>A tab click: activates the tab's form.</summary>
+		internal void SelectTab(MdiTab tab)
+		{
+			if (tab.Form != this.mdiParent.ActiveMdiChild || this.lastActivatedTab != tab)
+				this.ActivateTab(tab);
+		}
+
+		/// <summary>The close button: closes the tab's form (TabClosing can cancel), or hides it where TabCloseAction is Hide.</summary>
+		internal void CloseTab(MdiTab tab)
+		{
+			if (tab == null || this.ResolveTabSetting(tab, s => s.AllowClose) == DefaultableBoolean.False)
+				return;
+			MdiTabCloseAction action = this.ResolveTabSetting(tab, s => s.TabCloseAction);
+			if (action == MdiTabCloseAction.None)
+				return;
+			if (action != MdiTabCloseAction.Hide)
+			{
+				tab.Form.Close();
+				return;
+			}
+			CancelableMdiTabEventArgs closing = new CancelableMdiTabEventArgs(tab);
+			if (this.TabClosing != null)
+				this.TabClosing(this, closing);
+			if (closing.Cancel)
+				return;
+			tab.Form.Hide();
+			if (this.TabClosed != null)
+				this.TabClosed(this, new MdiTabEventArgs(tab));
+		}
+
+		/// <summary>The tab's context menu: Close, and the new-group and move items that apply; InitializeContextMenu can add items or cancel it.</summary>
+		internal void ShowContextMenu(MdiTab tab, Control control, Point point)
+		{
+			ContextMenu menu = new ContextMenu();
+			if (this.ResolveTabSetting(tab, s => s.AllowClose) != DefaultableBoolean.False && this.ResolveTabSetting(tab, s => s.TabCloseAction) != MdiTabCloseAction.None)
+				menu.MenuItems.Add("&Close", (sender, e) => this.CloseTab(tab));
+			this.AddGroupItems(menu, tab, true);
+			MdiTabContextMenuEventArgs args = new MdiTabContextMenuEventArgs(tab, menu);
+			if (this.InitializeContextMenu != null)
+				this.InitializeContextMenu(this, args);
+			if (!args.Cancel && menu.MenuItems.Count > 0)
+				menu.Show(control, point);
+		}
+
+		/// <summary>New Horizontal/Vertical Tab Group where the tab's group has another tab and another group may be made (in the groups' orientation once there are two), and the move items.</summary>
+		private void AddGroupItems(ContextMenu menu, MdiTab tab, bool moves)
+		{
+			MdiTabGroup group = tab.TabGroup;
+			List<MenuItem> items = new List<MenuItem>();
+			bool more = group.Tabs.Count > 1 && this.TabGroups.Count < this.MaxTabGroups, one = this.TabGroups.Count == 1;
+			if (more && this.AllowHorizontalTabGroups && (one || this.Orientation == Orientation.Horizontal))
+				items.Add(new MenuItem("New Hori&zontal Tab Group", (sender, e) => this.NewGroup(tab, Orientation.Horizontal)));
+			if (more && this.AllowVerticalTabGroups && (one || this.Orientation == Orientation.Vertical))
+				items.Add(new MenuItem("New &Vertical Tab Group", (sender, e) => this.NewGroup(tab, Orientation.Vertical)));
+			if (moves && group.Index > 0)
+				items.Add(new MenuItem("Move to P&revious Tab Group", (sender, e) => tab.MoveToGroup(MdiTabGroupPosition.Previous)));
+			if (moves && group.Index < this.TabGroups.Count - 1)
+				items.Add(new MenuItem("Move to &Next Tab Group", (sender, e) => tab.MoveToGroup(MdiTabGroupPosition.Next)));
+			if (items.Count > 0 && menu.MenuItems.Count > 0)
+				menu.MenuItems.Add("-");
+			menu.MenuItems.AddRange(items.ToArray());
+		}
+
+		private void NewGroup(MdiTab tab, Orientation orientation)
+		{
+			if (this.TabGroups.Count == 1)
+				this.Orientation = orientation;
+			tab.MoveToNewGroup(MdiTabGroupPosition.Next);
+		}
+
+		/// <summary>A tab drag starts: TabDragging can cancel it.</summary>
+		internal bool StartDrag(MdiTab tab)
+		{
+			CancelableMdiTabEventArgs args = new CancelableMdiTabEventArgs(tab);
+			if (this.TabDragging != null)
+				this.TabDragging(this, args);
+			return !args.Cancel;
+		}
+
+		private MdiTabGroupStrip StripAt(Point screenPoint)
+		{
+			foreach (MdiTabGroupStrip strip in this.strips.Values)
+				if (strip.RectangleToScreen(strip.ClientRectangle).Contains(screenPoint))
+					return strip;
+			return null;
+		}
+
+		private bool DragsAcrossGroups(MdiTab tab)
+		{
+			MdiTabDragStyle style = this.ResolveTabSetting(tab, s => s.AllowDrag);
+			return style == MdiTabDragStyle.Default || style == MdiTabDragStyle.WithinAndAcrossTabGroups;
+		}
+
+		/// <summary>Whether the dragged tab can drop at the point: on its own strip, another group's strip that allows drops (TabDragOver has the last word), or the MDI area (for a new group).</summary>
+		internal bool CanDrop(MdiTab tab, Point screenPoint)
+		{
+			MdiTabGroupStrip strip = this.StripAt(screenPoint);
+			if (strip == null)
+				return this.DragsAcrossGroups(tab) && this.mdiClient.RectangleToScreen(this.mdiClient.ClientRectangle).Contains(screenPoint);
+			if (strip.Group != tab.TabGroup && (!this.DragsAcrossGroups(tab) || MdiTabGroupStrip.Pick(strip.Group.Settings.AllowDrop, this.TabGroupSettings.AllowDrop) == DefaultableBoolean.False))
+				return false;
+			MdiTabDragOverEventArgs args = new MdiTabDragOverEventArgs(tab);
+			if (this.TabDragOver != null)
+				this.TabDragOver(this, args);
+			return args.DragOverAllowed;
+		}
+
+		/// <summary>A tab dropped on a strip moves to the place there (TabMoving can cancel; then TabMoved and TabDropped); dropped on the MDI area it offers the new groups.</summary>
+		internal void DropTab(MdiTab tab, Point screenPoint)
+		{
+			if (tab.TabGroup == null || !this.CanDrop(tab, screenPoint))
+				return;
+			MdiTabGroupStrip strip = this.StripAt(screenPoint);
+			if (strip == null)
+			{
+				ContextMenu menu = new ContextMenu();
+				this.AddGroupItems(menu, tab, false);
+				if (menu.MenuItems.Count == 0)
+					return;
+				menu.MenuItems.Add("-");
+				menu.MenuItems.Add("Cancel");
+				menu.Show(this.mdiParent, this.mdiParent.PointToClient(screenPoint));
+				return;
+			}
+			MdiTabGroup target = strip.Group;
+			int index = strip.InsertIndexAt(strip.PointToClient(screenPoint));
+			if (target == tab.TabGroup)
+			{
+				if (index == tab.Index || index == tab.Index + 1)
+					return;
+				if (index > tab.Index)
+					index--;
+			}
+			MdiTabMovingEventArgs moving = new MdiTabMovingEventArgs(tab, target);
+			if (this.TabMoving != null)
+				this.TabMoving(this, moving);
+			if (moving.Cancel)
+				return;
+			this.MoveTab(tab, target, index);
+			if (this.TabDropped != null)
+				this.TabDropped(this, new MdiTabDroppedEventArgs(tab));
+		}
+
+		internal bool RaiseScrolling(MdiTabGroup group)
+		{
+			MdiTabGroupScrollingEventArgs args = new MdiTabGroupScrollingEventArgs(group);
+			if (this.TabGroupScrolling != null)
+				this.TabGroupScrolling(this, args);
+			return !args.Cancel;
+		}
+
+		internal void RaiseScrolled(MdiTabGroup group)
+		{
+			if (this.TabGroupScrolled != null)
+				this.TabGroupScrolled(this, new MdiTabGroupScrolledEventArgs(group));
+		}
+
+		internal bool RaiseSplitterDragging(MdiTabGroup group)
+		{
+			MdiSplitterDraggingEventArgs args = new MdiSplitterDraggingEventArgs(group);
+			if (this.SplitterDragging != null)
+				this.SplitterDragging(this, args);
+			return !args.Cancel;
+		}
+
+		/// <summary>A splitter let go after moving: the group before it and the next one get the new extents (each at least 24 pixels) unless TabGroupResizing cancels; then TabGroupResized and SplitterDragged.</summary>
+		internal void ResizeGroups(MdiTabGroup group, int moved)
+		{
+			MdiTabGroup next = group.Index + 1 < this.TabGroups.Count ? this.TabGroups[group.Index + 1] : null;
+			MdiTabGroup[] groups = { group, next };
+			MdiTabGroupResizingEventArgs resizing = null;
+			if (next != null && moved != 0)
+			{
+				moved = System.Math.Max(24 - group.Extent, System.Math.Min(moved, next.Extent - 24));
+				resizing = new MdiTabGroupResizingEventArgs(groups, new[] { group.Extent + moved, next.Extent - moved });
+				if (this.TabGroupResizing != null)
+					this.TabGroupResizing(this, resizing);
+				if (!resizing.Cancel)
+				{
+					group.Extent = resizing.GetNewExtent(group);
+					next.Extent = resizing.GetNewExtent(next);
+				}
+			}
+			this.LayoutTabs();
+			if (resizing != null && !resizing.Cancel && this.TabGroupResized != null)
+				this.TabGroupResized(this, new MdiTabGroupResizedEventArgs(groups));
+			if (this.SplitterDragged != null)
+				this.SplitterDragged(this, new MdiTabGroupEventArgs(group));
+		}
+
+		#endregion // Tab strips
 
 		public void BeginInit()
 		{

@@ -9,6 +9,13 @@ namespace Infragistics.Win.UltraWinToolbars
 		}
 
 		public string Key { get; private set; }
+
+		/// <summary>The item's key (its name).</summary>
+		public override string ToString()
+		{
+			return this.Key;
+		}
+
 		public string Title { get; set; }
 		public string Description { get; set; }
 		public string ToolTipText { get; set; }

@@ -80,7 +80,7 @@ namespace Infragistics.Win.UltraWinToolbars
 			get { return this.NonInheritedContextualTabGroups; }
 		}
 
-		/// <summary>What shows the ribbon's and quick access toolbar's customization dialog (none: they cannot be customized).</summary>
+		/// <summary>What shows the ribbon's and quick access toolbar's customization dialog (from the ribbon's menus; none: they cannot be customized).</summary>
 		public Infragistics.Win.SupportDialogs.RibbonCustomizationProvider.IRibbonCustomizationProvider RibbonCustomizationProvider { get; set; }
 
 		public string FileMenuButtonCaption

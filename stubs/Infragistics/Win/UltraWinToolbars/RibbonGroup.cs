@@ -22,7 +22,17 @@ namespace Infragistics.Win.UltraWinToolbars
 		}
 
 		public string Key { get; private set; }
+
+		/// <summary>The group's key (its name).</summary>
+		public override string ToString()
+		{
+			return this.Key;
+		}
+
 		public string Caption { get; set; }
+
+		/// <summary>Whether its tab shows the group (the customization dialog hides it when unchecked).</summary>
+		internal bool Visible { get; set; } = true;
 		/// <summary>The letters that pick it from the keyboard when key tips show.</summary>
 		public string KeyTip { get; set; }
 		/// <summary>The key of the tool shown as the group's dialog box launcher.</summary>

@@ -14,6 +14,12 @@ namespace Infragistics.Win.UltraWinToolbars
 
 		public string Key { get; private set; }
 
+		/// <summary>The tool's key (its name).</summary>
+		public override string ToString()
+		{
+			return this.Key;
+		}
+
 		/// <summary>The manager whose tools hold this tool.</summary>
 		public UltraToolbarsManager ToolbarsManager { get; internal set; }
 

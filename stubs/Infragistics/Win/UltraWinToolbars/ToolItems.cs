@@ -1,5 +1,7 @@
-// Stand-in for the vendor control library (not its code): makes the plain strip items that show a manager's tools on its toolbars, ribbon groups and quick access toolbar.
+// Stand-in for the vendor control library (not its code): makes the plain strip items that show a manager's tools on its toolbars, ribbon groups and quick access toolbar, and the drop-downs of its menus, lists and galleries.
+using System.Collections.Generic;
 using System.Drawing;
+using System.Linq;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinToolbars
@@ -34,8 +36,9 @@ namespace Infragistics.Win.UltraWinToolbars
 
 		/// <summary>The item that shows the tool (null for a hidden tool): a combo box, text box, label, a drop-down for popup menus,
 		/// list and gallery tools, else a button (checked for a pressed state button) whose click does the tool's click.
-		/// menuStyle makes menu-bar items; size is the tool's size on a ribbon (Large puts the image above the text).</summary>
-		internal static ToolStripItem Create(UltraToolbarsManager manager, ToolBase instance, bool menuStyle, RibbonToolSize size)
+		/// menuStyle makes menu-bar items; size is the tool's size on a ribbon (Large puts the image above the text); a button shown in a
+		/// drop-down (closeFirst) closes it before the tool's click is done (so a dialog the click shows isn't under it).</summary>
+		internal static ToolStripItem Create(UltraToolbarsManager manager, ToolBase instance, bool menuStyle, RibbonToolSize size, ToolStripDropDown closeFirst = null)
 		{
 			ToolBase tool = Resolve(manager, instance);
 			if (!tool.SharedProps.Visible)
@@ -80,6 +83,11 @@ namespace Infragistics.Win.UltraWinToolbars
 				ToolStripDropDownItem dropDown = menuStyle ? (ToolStripDropDownItem)new ToolStripMenuItem(text) : new ToolStripDropDownButton(text);
 				dropDown.DropDownItems.Add(new ToolStripSeparator());
 				dropDown.DropDownOpening += (sender, e) => FillDropDown(manager, tool, (ToolStripDropDownMenu)dropDown.DropDown);
+				dropDown.DropDownOpened += (sender, e) => manager.OnAfterToolDropdown(tool);
+				dropDown.DropDownClosed += (sender, e) => manager.OnAfterToolCloseup(tool);
+				// Mono doesn't dispose an item's drop-down with it: a gallery's (with its tiles) goes with the tool's item.
+				if (tool is PopupGalleryTool)
+					dropDown.Disposed += (sender, e) => dropDown.DropDown.Dispose();
 				item = dropDown;
 			}
 			else
@@ -89,10 +97,21 @@ namespace Infragistics.Win.UltraWinToolbars
 					item = new ToolStripMenuItem(text) { Checked = stateButton != null && stateButton.Checked };
 				else
 					item = new ToolStripButton(text) { Checked = stateButton != null && stateButton.Checked };
-				item.Click += (sender, e) => manager.ClickTool(tool);
+				item.Click += (sender, e) =>
+				{
+					if (closeFirst != null)
+						closeFirst.Close();
+					manager.ClickTool(tool);
+				};
 			}
 			item.Enabled = tool.SharedProps.Enabled;
 			item.ToolTipText = tool.SharedProps.ToolTipText ?? tool.SharedProps.ToolTipTitle;
+			// Mono keeps a tooltip up over the menu a tool drops down, where it takes the menu's clicks: drop-down tools show none.
+			if (item is ToolStripDropDownItem)
+			{
+				item.AutoToolTip = false;
+				item.ToolTipText = null;
+			}
 			if (!(item is ToolStripControlHost))
 			{
 				Image image = GetImage(manager, tool, size == RibbonToolSize.Large);
@@ -106,6 +125,7 @@ namespace Infragistics.Win.UltraWinToolbars
 				}
 			}
 			tool.ShownItem = item;
+			item.Tag = tool;
 			return item;
 		}
 
@@ -124,25 +144,183 @@ namespace Infragistics.Win.UltraWinToolbars
 				manager.FillMenu(menu, tool.Key);
 				return;
 			}
-			menu.Items.Clear();
+			ClearItems(menu);
 			if (tool is ListTool)
 			{
 				manager.AddMenuItems(menu, new ToolBase[] { tool });
 				return;
 			}
 			PopupGalleryTool gallery = (PopupGalleryTool)tool;
-			foreach (GalleryToolItem galleryItem in gallery.Items)
+			if (!manager.RaiseBeforeToolDropdown(gallery))
+				FillGallery(manager, gallery, menu);
+		}
+
+		/// <summary>Takes the menu's items out and disposes them (with the gallery panel a tile view hosts).</summary>
+		private static void ClearItems(ToolStripDropDownMenu menu)
+		{
+			ToolStripItem[] old = new ToolStripItem[menu.Items.Count];
+			menu.Items.CopyTo(old, 0);
+			menu.Items.Clear();
+			foreach (ToolStripItem item in old)
+				item.Dispose();
+		}
+
+		/// <summary>A gallery's items: as menu items for a MenuCommand gallery, else as tiles (see AddGalleryTiles).</summary>
+		private static void FillGallery(UltraToolbarsManager manager, PopupGalleryTool gallery, ToolStripDropDownMenu menu)
+		{
+			ClearItems(menu);
+			if (gallery.ItemStyle == ItemStyle.MenuCommand)
 			{
-				GalleryToolItem clicked = galleryItem;
-				ToolStripMenuItem item = new ToolStripMenuItem(galleryItem.Title ?? galleryItem.Key) { Checked = galleryItem.Key == gallery.SelectedItemKey };
-				item.Click += (sender, e) => manager.ClickGalleryItem(gallery, clicked);
-				// Resting the mouse on an item makes it the gallery's active item (a live preview); leaving the gallery clears it.
-				item.MouseEnter += (sender, e) => manager.ActivateGalleryItem(gallery, clicked);
-				menu.Items.Add(item);
+				foreach (GalleryToolItem galleryItem in gallery.Items)
+				{
+					GalleryToolItem clicked = galleryItem;
+					ToolStripMenuItem item = new ToolStripMenuItem(galleryItem.Title ?? galleryItem.Key) { Checked = galleryItem.Key == gallery.SelectedItemKey };
+					// An item that names a font shows in it (a font gallery).
+					string fontName = galleryItem.Settings.Appearance.FontData.Name;
+					if (!string.IsNullOrEmpty(fontName))
+						item.Font = new Font(fontName, menu.Font.Size);
+					item.Click += (sender, e) => manager.ClickGalleryItem(gallery, clicked);
+					// Resting the mouse on an item makes it the gallery's active item (a live preview); leaving the gallery clears it.
+					item.MouseEnter += (sender, e) => manager.ActivateGalleryItem(gallery, clicked);
+					menu.Items.Add(item);
+				}
 			}
+			else
+				AddGalleryTiles(manager, gallery, menu);
 			menu.Closed -= OnGalleryClosed;
 			menu.Closed += OnGalleryClosed;
 			menu.Tag = gallery;
+		}
+
+		/// <summary>The gallery's items as tiles in columns (each with the item's image and colour and, where the gallery shows item texts, its title;
+		/// the title and description as its tooltip), under the captions of the groups that the selected group filter shows (all groups, or all items,
+		/// where there is none), with a menu item above them to pick another filter. The selected item is framed.</summary>
+		private static void AddGalleryTiles(UltraToolbarsManager manager, PopupGalleryTool gallery, ToolStripDropDownMenu menu)
+		{
+			GalleryToolItemGroupFilter filter = gallery.SelectedGroupFilterKey != null && gallery.GroupFilters.Contains(gallery.SelectedGroupFilterKey)
+				? gallery.GroupFilters[gallery.SelectedGroupFilterKey] : null;
+			if (gallery.GroupFilters.Count > 0)
+			{
+				// A filter picked with the mouse leaves the gallery open (the menu's Closing is cancelled) and shows its items.
+				ToolStripMenuItem filters = new ToolStripMenuItem(filter != null ? filter.Text ?? filter.Key : "Filter");
+				bool keepOpen = false;
+				ToolStripDropDownClosingEventHandler closing = null;
+				closing = (sender, e) =>
+				{
+					if (keepOpen)
+						e.Cancel = true;
+					else
+						menu.Closing -= closing;
+					keepOpen = false;
+				};
+				menu.Closing += closing;
+				foreach (GalleryToolItemGroupFilter each in gallery.GroupFilters)
+				{
+					string key = each.Key;
+					ToolStripMenuItem choice = new ToolStripMenuItem(each.Text ?? each.Key) { Checked = each == filter };
+					choice.MouseDown += (sender, e) => keepOpen = true;
+					choice.Click += (sender, e) =>
+					{
+						gallery.SelectedGroupFilterKey = key;
+						menu.Closing -= closing;
+						menu.BeginInvoke((MethodInvoker)(() => FillGallery(manager, gallery, menu)));
+					};
+					filters.DropDownItems.Add(choice);
+				}
+				menu.Items.Add(filters);
+			}
+			List<KeyValuePair<string, List<GalleryToolItem>>> sections = new List<KeyValuePair<string, List<GalleryToolItem>>>();
+			IEnumerable<string> groupKeys = filter != null ? (IEnumerable<string>)filter.Groups : gallery.Groups.Select(g => g.Key);
+			foreach (string groupKey in groupKeys)
+				if (gallery.Groups.Contains(groupKey))
+				{
+					GalleryToolItemGroup group = gallery.Groups[groupKey];
+					sections.Add(new KeyValuePair<string, List<GalleryToolItem>>(group.Text ?? group.Key, group.Items.Where(gallery.Items.Exists).Select(k => gallery.Items[k]).ToList()));
+				}
+			if (gallery.Groups.Count == 0)
+				sections.Add(new KeyValuePair<string, List<GalleryToolItem>>(null, gallery.Items.ToList()));
+
+			int columns = gallery.MaxDropDownColumns > 0 ? gallery.MaxDropDownColumns : System.Math.Max(gallery.MinDropDownColumns, System.Math.Max(gallery.MinPreviewColumns, 4));
+			Size cell = gallery.ItemSizeInPreview.IsEmpty ? new Size(96, 48) : gallery.ItemSizeInPreview;
+			bool showText = gallery.ItemStyle != ItemStyle.ImageOnly && gallery.ShowItemText != ShowGalleryItemText.Never && gallery.ShowItemText != ShowGalleryItemText.InPreview && cell.Width >= 40;
+			int width = columns * (cell.Width + 4);
+			FlowLayoutPanel panel = new FlowLayoutPanel { AutoScroll = true, Padding = Padding.Empty, Margin = Padding.Empty };
+			System.Windows.Forms.ToolTip tips = new System.Windows.Forms.ToolTip();
+			// Closed, the tiles go (they are made anew each time the gallery drops down).
+			ToolStripDropDownClosedEventHandler closed = null;
+			closed = (sender, e) =>
+			{
+				tips.Dispose();
+				menu.Closed -= closed;
+				menu.BeginInvoke((MethodInvoker)(() => { if (!menu.Visible) ClearItems(menu); }));
+			};
+			menu.Closed += closed;
+			int height = 0;
+			foreach (KeyValuePair<string, List<GalleryToolItem>> section in sections)
+			{
+				if (section.Key != null)
+				{
+					panel.Controls.Add(new Label { Text = section.Key, AutoSize = false, Size = new Size(width, 18), Margin = Padding.Empty, Font = new Font(menu.Font, FontStyle.Bold) });
+					height += 18;
+				}
+				foreach (GalleryToolItem galleryItem in section.Value)
+					panel.Controls.Add(CreateGalleryTile(manager, gallery, galleryItem, cell, showText, menu, tips));
+				height += (section.Value.Count + columns - 1) / columns * (cell.Height + 4);
+			}
+			panel.Size = new Size(width + SystemInformation.VerticalScrollBarWidth, System.Math.Min(400, height + 4));
+			// The menu sizes its items by their preferred size: the panel's is its size.
+			panel.MinimumSize = panel.MaximumSize = panel.Size;
+			menu.Items.Add(new ToolStripControlHost(panel) { AutoSize = false, Size = panel.Size, Margin = Padding.Empty });
+		}
+
+		/// <summary>A tile of a gallery item: resting the mouse on it makes it the gallery's active item (a live preview), a click selects it.</summary>
+		private static Label CreateGalleryTile(UltraToolbarsManager manager, PopupGalleryTool gallery, GalleryToolItem galleryItem, Size cell, bool showText, ToolStripDropDown menu, System.Windows.Forms.ToolTip tips)
+		{
+			Appearance appearance = galleryItem.Settings.Appearance;
+			bool selected = galleryItem.Key == gallery.SelectedItemKey;
+			Label tile = new Label { AutoSize = false, Size = cell, Margin = new Padding(2), BorderStyle = selected ? BorderStyle.FixedSingle : BorderStyle.None };
+			tile.BackColor = appearance.BackColor.IsEmpty ? SystemColors.Window : appearance.BackColor;
+			object image = appearance.Image;
+			ImageList images = manager.ImageListLarge ?? manager.ImageListSmall;
+			if (image is int && images != null && (int)image >= 0 && (int)image < images.Images.Count)
+				image = images.Images[(int)image];
+			if (image is Image)
+			{
+				tile.Image = (Image)image;
+				tile.ImageAlign = showText ? ContentAlignment.TopCenter : ContentAlignment.MiddleCenter;
+			}
+			string title = galleryItem.Title ?? galleryItem.Key;
+			if (showText)
+			{
+				tile.Text = title;
+				tile.TextAlign = image is Image ? ContentAlignment.BottomCenter : ContentAlignment.MiddleCenter;
+			}
+			tips.SetToolTip(tile, string.IsNullOrEmpty(galleryItem.ToolTipText) ? title : galleryItem.ToolTipText);
+			// The item under the mouse is framed (drawn: a changed border style makes the label anew under Mono, which enters it again).
+			bool hot = false;
+			tile.Paint += (sender, e) =>
+			{
+				if (hot)
+					using (Pen pen = new Pen(SystemColors.Highlight, 2))
+						e.Graphics.DrawRectangle(pen, 1, 1, tile.Width - 2, tile.Height - 2);
+			};
+			tile.MouseEnter += (sender, e) =>
+			{
+				hot = true;
+				tile.Invalidate();
+				manager.ActivateGalleryItem(gallery, galleryItem);
+			};
+			tile.MouseLeave += (sender, e) =>
+			{
+				hot = false;
+				tile.Invalidate();
+			};
+			tile.Click += (sender, e) =>
+			{
+				menu.Close();
+				manager.ClickGalleryItem(gallery, galleryItem);
+			};
+			return tile;
 		}
 	}
 }

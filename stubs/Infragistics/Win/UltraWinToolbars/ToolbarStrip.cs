@@ -25,6 +25,7 @@ namespace Infragistics.Win.UltraWinToolbars
 					this.Items.Add(new FilteredSeparator(this));
 				this.Items.Add(item);
 			}
+			ToolBadges.Attach(this, manager, toolbar.NotificationBadgeSettings);
 		}
 
 		/// <summary>Asks the draw filter for the phase of the element; true when it drew it.</summary>

@@ -60,6 +60,15 @@ namespace Infragistics.Win.UltraWinToolbars
 		}
 
 		private int builtWidth = -1;
+		private bool builtTouch;
+
+		/// <summary>A layout after touch metrics were turned on or off (the touch provider lays the form out again) shows the toolbars again.</summary>
+		protected override void OnLayout(LayoutEventArgs e)
+		{
+			base.OnLayout(e);
+			if (this.ToolbarsManager != null && this.builtWidth >= 0 && this.builtTouch != this.ToolbarsManager.IsTouchEnabled(this))
+				this.OnManagerLayoutChanged(this, e);
+		}
 
 		/// <summary>A top or bottom area made wider or narrower wraps its toolbars again.</summary>
 		protected override void OnSizeChanged(System.EventArgs e)
@@ -86,6 +95,7 @@ namespace Infragistics.Win.UltraWinToolbars
 			Control[] old = new Control[this.Controls.Count];
 			this.Controls.CopyTo(old, 0);
 			this.builtWidth = this.Width;
+			this.builtTouch = this.ToolbarsManager.IsTouchEnabled(this);
 			bool vertical = this.Dock == DockStyle.Left || this.Dock == DockStyle.Right;
 			System.Collections.Generic.List<Control> rows = new System.Collections.Generic.List<Control>();
 			if (this.dockedPosition == DockedPosition.Top && this.ToolbarsManager.Ribbon.Visible)
@@ -103,6 +113,10 @@ namespace Infragistics.Win.UltraWinToolbars
 					continue;
 				}
 				ToolbarStrip strip = new ToolbarStrip(this.ToolbarsManager, toolbar, vertical);
+				// Under touch metrics the tools get more room around their text.
+				if (this.builtTouch)
+					foreach (ToolStripItem item in strip.Items)
+						item.Padding = new Padding(item.Padding.Left + 6, item.Padding.Top + 6, item.Padding.Right + 6, item.Padding.Bottom + 6);
 				if (strip.Items.Count > 0)
 					rows.Add(strip);
 			}

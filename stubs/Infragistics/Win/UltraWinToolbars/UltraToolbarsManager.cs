@@ -8,8 +8,24 @@ namespace Infragistics.Win.UltraWinToolbars
 {
 	public class UltraToolbarsManager : Component, ISupportInitialize, IPopupItemProvider
 	{
-		/// <summary>Whether the toolbars use touch metrics (kept).</summary>
-		public DefaultableBoolean TouchEnabled { get; set; }
+		private DefaultableBoolean touchEnabled;
+
+		/// <summary>Whether the toolbars use touch metrics (Default: as the touch provider around their dock area says); a change shows the toolbars again.</summary>
+		public DefaultableBoolean TouchEnabled
+		{
+			get { return this.touchEnabled; }
+			set
+			{
+				this.touchEnabled = value;
+				this.RequestRefresh();
+			}
+		}
+
+		/// <summary>Whether the toolbars shown in the dock area use touch metrics (see TouchEnabled).</summary>
+		internal bool IsTouchEnabled(Control dockArea)
+		{
+			return this.touchEnabled == DefaultableBoolean.Default ? Infragistics.Win.Touch.UltraTouchProvider.IsTouchEnabled(dockArea) : this.touchEnabled == DefaultableBoolean.True;
+		}
 
 		private readonly RootToolsCollection tools;
 		private readonly Ribbon ribbon;
@@ -305,6 +321,7 @@ namespace Infragistics.Win.UltraWinToolbars
 					continue;
 				}
 				ToolStripMenuItem item = new ToolStripMenuItem(tool.SharedProps.Caption ?? tool.Key);
+				item.Tag = tool;
 				item.Enabled = tool.SharedProps.Enabled;
 				item.Checked = tool is StateButtonTool && ((StateButtonTool)tool).Checked;
 				Appearance appearance = tool.SharedProps.AppearancesSmall.Appearance;
@@ -366,6 +383,39 @@ namespace Infragistics.Win.UltraWinToolbars
 				this.AfterRibbonTabCloseUp(this, new RibbonTabEventArgs(tab));
 		}
 
+		/// <summary>Set when a tab is picked by its key tip: the ribbon made anew shows the tab's key tips.</summary>
+		internal bool KeyTipsOfTab { get; set; }
+
+		/// <summary>Raises BeforeToolbarListDropdown (the ribbon's right-click menu); true when a handler cancelled it.</summary>
+		internal bool OnBeforeToolbarListDropdown()
+		{
+			BeforeToolbarListDropdownEventArgs e = new BeforeToolbarListDropdownEventArgs();
+			if (this.BeforeToolbarListDropdown != null)
+				this.BeforeToolbarListDropdown(this, e);
+			return e.Cancel;
+		}
+
+		/// <summary>Raises BeforeRibbonGroupDropDown (a collapsed group, or one on the quick access toolbar); true when a handler cancelled it.</summary>
+		internal bool OnBeforeRibbonGroupDropDown(RibbonGroup group)
+		{
+			BeforeRibbonGroupDropDownEventArgs e = new BeforeRibbonGroupDropDownEventArgs(group);
+			if (this.BeforeRibbonGroupDropDown != null)
+				this.BeforeRibbonGroupDropDown(this, e);
+			return e.Cancel;
+		}
+
+		internal void OnAfterRibbonGroupDropDown(RibbonGroup group)
+		{
+			if (this.AfterRibbonGroupDropDown != null)
+				this.AfterRibbonGroupDropDown(this, new RibbonGroupEventArgs(group));
+		}
+
+		internal void OnAfterRibbonGroupCloseUp(RibbonGroup group)
+		{
+			if (this.AfterRibbonGroupCloseUp != null)
+				this.AfterRibbonGroupCloseUp(this, new RibbonGroupEventArgs(group));
+		}
+
 		/// <summary>The creation filter sees the client area element of each popup menu that drops down.</summary>
 		private void OnPopupMenuCreated(ToolStripDropDownMenu menu, PopupMenuTool popup)
 		{
@@ -391,6 +441,21 @@ namespace Infragistics.Win.UltraWinToolbars
 				item.Click += (sender, args) => window.Activate();
 				menu.Items.Add(item);
 			}
+		}
+
+		/// <summary>Raises BeforeToolDropdown for the tool (a gallery about to drop down); true when a handler cancelled it.</summary>
+		internal bool RaiseBeforeToolDropdown(ToolBase tool)
+		{
+			BeforeToolDropdownEventArgs e = new BeforeToolDropdownEventArgs(tool);
+			this.OnBeforeToolDropdown(e);
+			return e.Cancel;
+		}
+
+		/// <summary>Raised after a tool (a popup menu or gallery) has dropped down.</summary>
+		internal void OnAfterToolDropdown(ToolBase tool)
+		{
+			if (this.AfterToolDropdown != null)
+				this.AfterToolDropdown(this, new ToolDropdownEventArgs(tool));
 		}
 
 		protected virtual void OnBeforeToolDropdown(BeforeToolDropdownEventArgs e)

@@ -3,6 +3,10 @@ namespace Infragistics.Win.UltraWinTree
 {
 	public enum AllowCellEdit
 	{
-		Default, Full
+		Default, Full,
+		/// <summary>The cells can't be put in edit mode.</summary>
+		Disabled,
+		/// <summary>The cells go into edit mode, but their text can't be changed.</summary>
+		ReadOnly,
 	}
 }

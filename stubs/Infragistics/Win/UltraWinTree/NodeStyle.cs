@@ -4,10 +4,10 @@ namespace Infragistics.Win.UltraWinTree
 	public enum NodeStyle
 	{
 		Default,
-		Standard,
 		CheckBox,
 		CheckBoxTriState,
 		OptionButton,
+		Standard,
 		Synchronized,
 	}
 }

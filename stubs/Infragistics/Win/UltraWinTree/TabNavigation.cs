@@ -3,6 +3,10 @@ namespace Infragistics.Win.UltraWinTree
 {
 	public enum TabNavigation
 	{
-		Default
+		Default,
+		/// <summary>Tab ends the cell's edit and edits the next editable cell.</summary>
+		NextCell,
+		/// <summary>Tab ends the cell's edit and moves to the next control.</summary>
+		NextControl,
 	}
 }

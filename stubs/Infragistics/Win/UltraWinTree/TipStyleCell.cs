@@ -3,6 +3,9 @@ namespace Infragistics.Win.UltraWinTree
 {
 	public enum TipStyleCell
 	{
-		Default
+		Default,
+		/// <summary>A tip shows the full text of a cell that is cut off.</summary>
+		Show,
+		Hide,
 	}
 }

@@ -69,6 +69,13 @@ namespace Infragistics.Win.UltraWinTree
 		protected override void Dispose(bool disposing)
 		{
 			Override.SettingChanged -= this.OnOverrideSettingChanged;
+			if (disposing && this.cellTip != null)
+				this.cellTip.Dispose();
+			if (this.boundManager != null)
+			{
+				this.boundManager.ItemChanged -= this.OnBoundListReplaced;
+				this.boundManager.ListChanged -= this.OnBoundListReplaced;
+			}
 			base.Dispose(disposing);
 		}
 
@@ -89,7 +96,10 @@ namespace Infragistics.Win.UltraWinTree
 			{
 				if (this.activeNode == value) return;
 				this.activeNode = value;
+				if (this.activeCell != null && this.activeCell.Node != value)
+					this.ActiveCell = null;
 				this.Invalidate();
+				this.SynchronizeCurrency(value);
 				if (this.AfterActivate != null)
 					this.AfterActivate(this, new NodeEventArgs(value));
 			}
@@ -193,7 +203,14 @@ namespace Infragistics.Win.UltraWinTree
 		}
 		/// <summary>The pixels each level of nodes is indented by.</summary>
 		public int Indent { get; set; } = NodeIndent;
-		public UltraTreeNodeCell ActiveCell { get; set; }
+		private UltraTreeNodeCell activeCell;
+
+		/// <summary>The cell last clicked or edited in a view that shows cells (drawn in its active cell appearance, with a focus rectangle while the tree has the focus), or null.</summary>
+		public UltraTreeNodeCell ActiveCell
+		{
+			get { return this.activeCell; }
+			set { this.activeCell = value; this.Invalidate(); }
+		}
 		public UpdateMode UpdateMode { get; set; }
 
 		private UltraTreeColumnSettings columnSettings;
@@ -215,8 +232,12 @@ namespace Infragistics.Win.UltraWinTree
 			set { this.dataMember = value; this.BindData(); }
 		}
 
-		/// <summary>Whether the tree moves the form's currency managers to the active node's row (kept as set; the stand-in moves none).</summary>
+		/// <summary>Whether activating a node moves the form's currency managers of its list and its parent nodes' lists to their items (controls bound to those lists follow).</summary>
 		public bool SynchronizeCurrencyManager { get; set; }
+
+		private string boundMember;
+		private System.Collections.IList boundList;
+		private CurrencyManager boundManager;
 
 		/// <summary>Sets the data source and member and binds the tree.</summary>
 		public void SetDataBinding(object dataSource, string dataMember)
@@ -225,10 +246,12 @@ namespace Infragistics.Win.UltraWinTree
 			this.DataMember = dataMember;
 		}
 
-		private void BindData()
+		internal void BindData()
 		{
 			if (this.initializing || this.dataSource == null)
 				return;
+			this.EndCellEdit(true);
+			this.ActiveCell = null;
 			this.nodes.Clear();
 			// A member that names the source's own top list (an UltraDataSource's root band) binds that list.
 			string member = this.dataMember ?? string.Empty;
@@ -240,18 +263,96 @@ namespace Infragistics.Win.UltraWinTree
 			if (member.Length == 0 && dataSet != null && dataSet.Tables.Count > 0)
 				member = dataSet.Tables[0].TableName;
 			System.Collections.IList list;
-			try
+			if (this.boundManager != null)
 			{
-				list = ListBindingHelper.GetList(this.dataSource, member) as System.Collections.IList;
+				this.boundManager.ItemChanged -= this.OnBoundListReplaced;
+				this.boundManager.ListChanged -= this.OnBoundListReplaced;
+				this.boundManager = null;
 			}
-			catch (ArgumentException)
+			if (member.IndexOf('.') > 0)
 			{
-				// A member the source doesn't have binds nothing.
-				list = null;
+				// A path of relations ("Ports.Flights.Passengers") binds the list of the form's currency manager for it, which
+				// is the child rows of its parent lists' current items: when they move, the nodes are made again for the new list.
+				this.boundManager = (this.BindingContext ?? new BindingContext())[this.dataSource, member] as CurrencyManager;
+				list = this.boundManager != null ? this.boundManager.List : null;
+				if (this.boundManager != null)
+				{
+					this.boundManager.ItemChanged += this.OnBoundListReplaced;
+					this.boundManager.ListChanged += this.OnBoundListReplaced;
+				}
 			}
+			else
+			{
+				try
+				{
+					list = ListBindingHelper.GetList(this.dataSource, member) as System.Collections.IList;
+				}
+				catch (ArgumentException)
+				{
+					// A member the source doesn't have binds nothing.
+					list = null;
+				}
+			}
+			this.boundMember = member;
+			this.boundList = list;
 			if (list != null)
-				this.AddDataNodes(this.nodes, list, member.Length > 0 ? member : ListBindingHelper.GetListName(list, null));
+				this.AddDataNodes(this.nodes, list, member.Length > 0 ? member.Substring(member.LastIndexOf('.') + 1) : ListBindingHelper.GetListName(list, null));
 			this.Invalidate();
+		}
+
+		/// <summary>The bound currency manager's list was replaced (its parents moved): the nodes are made again.</summary>
+		private void OnBoundListReplaced(object sender, EventArgs e)
+		{
+			if (this.boundManager != null && this.boundManager.List != this.boundList)
+				this.BindData();
+		}
+
+		/// <summary>The item's position in the list; a data row's view is found by its row (another view of the same table holds other view objects).</summary>
+		private static int IndexOfItem(System.Collections.IList list, object item)
+		{
+			int index = list.IndexOf(item);
+			System.Data.DataRowView rowView = item as System.Data.DataRowView;
+			for (int i = 0; index < 0 && rowView != null && i < list.Count; i++)
+				if (list[i] is System.Data.DataRowView && ((System.Data.DataRowView)list[i]).Row == rowView.Row)
+					index = i;
+			return index;
+		}
+
+		/// <summary>With SynchronizeCurrencyManager, moves the form's currency managers of the lists of the node and its parent data nodes to their items, the top list first.</summary>
+		private void SynchronizeCurrency(UltraTreeNode node)
+		{
+			if (!this.SynchronizeCurrencyManager || node == null || this.dataSource == null || string.IsNullOrEmpty(this.boundMember) || this.BindingContext == null)
+				return;
+			List<UltraTreeNode> chain = new List<UltraTreeNode>();
+			for (UltraTreeNode n = node; n != null; n = n.Parent)
+				if (!n.IsBandNode)
+					chain.Insert(0, n);
+			string path = this.boundMember;
+			for (int i = 0; i < chain.Count; i++)
+			{
+				if (i > 0)
+					path += "." + chain[i].BandName;
+				CurrencyManager manager = this.BindingContext[this.dataSource, path] as CurrencyManager;
+				int index = manager != null && chain[i].ListObject != null ? IndexOfItem(manager.List, chain[i].ListObject) : -1;
+				if (index < 0 || manager.Position == index)
+					continue;
+				try
+				{
+					manager.Position = index;
+				}
+				catch (IndexOutOfRangeException)
+				{
+					// Mono: a related manager two levels down reads its parent's current item while the parent's list is
+					// being replaced (the parent has no position then). Moving the parent (the next node's list, or the
+					// first item of the node's child list) brings the managers below in line.
+					UltraTreeNode child = i == chain.Count - 1 && chain[i].HasNodes ? chain[i].Nodes[0] : null;
+					if (child != null && child.IsBandNode)
+						child = child.HasNodes ? child.Nodes[0] : null;
+					CurrencyManager childManager = child != null ? this.BindingContext[this.dataSource, path + "." + child.BandName] as CurrencyManager : null;
+					if (childManager != null && childManager.Count > 0)
+						childManager.Position = 0;
+				}
+			}
 		}
 
 		public event EventHandler<ColumnSetGeneratedEventArgs> ColumnSetGenerated;
@@ -264,9 +365,10 @@ namespace Infragistics.Win.UltraWinTree
 		{
 			System.ComponentModel.PropertyDescriptorCollection fields = ListBindingHelper.GetListItemProperties(list);
 			UltraTreeColumnSet columnSet = new UltraTreeColumnSet(bandName) { IsAutoGenerated = true, Control = this };
+			// A field that holds a list (a child relation) gets a column too: it gives the child band, and a handler that
+			// removes it leaves the band out. Such a column shows no cell.
 			foreach (System.ComponentModel.PropertyDescriptor field in fields)
-				if (!typeof(System.Collections.IList).IsAssignableFrom(field.PropertyType))
-					columnSet.Columns.Add(field.Name).DataType = field.PropertyType;
+				columnSet.Columns.Add(field.Name).DataType = field.PropertyType;
 			nodes.ColumnSetResolved = columnSet;
 			if (this.ColumnSetGenerated != null)
 				this.ColumnSetGenerated(this, new ColumnSetGeneratedEventArgs(columnSet));
@@ -275,7 +377,7 @@ namespace Infragistics.Win.UltraWinTree
 			// The node's text is its item's value of the set's NodeTextColumn, else of its first visible column.
 			UltraTreeNodeColumn textColumn = columnSet.NodeTextColumn;
 			foreach (UltraTreeNodeColumn column in columnSet.Columns)
-				if (textColumn == null && column.Visible)
+				if (textColumn == null && column.Visible && !IsChapteredColumn(column))
 					textColumn = column;
 			System.ComponentModel.PropertyDescriptor textField = textColumn != null ? fields.Find(textColumn.Key, true) : null;
 			foreach (object item in list)
@@ -287,16 +389,38 @@ namespace Infragistics.Win.UltraWinTree
 				foreach (System.ComponentModel.PropertyDescriptor field in fields)
 				{
 					UltraTreeNodeColumn column = columnSet.Columns[field.Name];
-					if (column != null)
+					if (column != null && !IsChapteredColumn(column))
 						node.SetCellValue(column, field.GetValue(item));
 				}
 				if (this.InitializeDataNode != null)
 					this.InitializeDataNode(this, new InitializeDataNodeEventArgs(node, false));
+				// A text column that is no field of the item (added by ColumnSetGenerated) shows the value InitializeDataNode gave its cell.
+				if (textColumn != null && textField == null)
+					node.Text = GetCellText(node, textColumn);
+				// The child bands: the list fields whose column the set still holds. A band node (its text the band's name)
+				// holds each band's nodes where ShowBandNodes is Always, or by Default where the item has more than one band.
+				List<System.ComponentModel.PropertyDescriptor> bands = new List<System.ComponentModel.PropertyDescriptor>();
 				foreach (System.ComponentModel.PropertyDescriptor field in fields)
+					if (typeof(System.Collections.IList).IsAssignableFrom(field.PropertyType) && columnSet.Columns[field.Name] != null)
+						bands.Add(field);
+				ShowBandNodes showBandNodes = this.ColumnSettings.ShowBandNodes;
+				bool bandNodes = showBandNodes == ShowBandNodes.Always || (showBandNodes == ShowBandNodes.Default && bands.Count > 1);
+				foreach (System.ComponentModel.PropertyDescriptor band in bands)
 				{
-					System.Collections.IList childList = typeof(System.Collections.IList).IsAssignableFrom(field.PropertyType) ? field.GetValue(item) as System.Collections.IList : null;
-					if (childList != null)
-						this.AddDataNodes(node.Nodes, childList, field.Name);
+					System.Collections.IList childList = band.GetValue(item) as System.Collections.IList;
+					if (childList == null)
+						continue;
+					TreeNodesCollection childNodes = node.Nodes;
+					if (bandNodes)
+					{
+						UltraTreeNode bandNode = node.Nodes.Add(null, band.Name);
+						bandNode.IsBandNode = true;
+						bandNode.BandName = band.Name;
+						if (this.InitializeDataNode != null)
+							this.InitializeDataNode(this, new InitializeDataNodeEventArgs(bandNode, false));
+						childNodes = bandNode.Nodes;
+					}
+					this.AddDataNodes(childNodes, childList, band.Name);
 				}
 			}
 			if (this.AfterDataNodesCollectionPopulated != null)
@@ -704,24 +828,29 @@ namespace Infragistics.Win.UltraWinTree
 
 		public System.Windows.Forms.ImageList ImageList { get; set; }
 
-		/// <summary>Goes up when the font changes, so cached sizes are measured again.</summary>
-		internal int MetricsVersion { get; private set; }
+		private int fontVersion;
+
+		/// <summary>Goes up when the font changes, and differs while touch metrics apply, so cached sizes are measured again.</summary>
+		internal int MetricsVersion
+		{
+			get { return this.fontVersion * 2 + (Infragistics.Win.Touch.UltraTouchProvider.IsTouchEnabled(this) ? 1 : 0); }
+		}
 
 		protected override void OnFontChanged(EventArgs e)
 		{
-			this.MetricsVersion++;
+			this.fontVersion++;
 			base.OnFontChanged(e);
 		}
 
-		/// <summary>No touch mode in the stand-in: the value is kept.</summary>
+		/// <summary>The size, half as large again under touch metrics.</summary>
 		internal int AdjustForTouchMode(int value)
 		{
-			return value;
+			return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, value);
 		}
 
 		internal Size AdjustForTouchMode(Size size)
 		{
-			return size;
+			return new Size(this.AdjustForTouchMode(size.Width), this.AdjustForTouchMode(size.Height));
 		}
 
 		// Plain drawing: the shown nodes as indented text lines of one fixed height, each with an
@@ -736,7 +865,45 @@ namespace Infragistics.Win.UltraWinTree
 
 		private int NodeHeight
 		{
-			get { return this.Font.Height + 4; }
+			get { return this.AdjustForTouchMode(this.Font.Height + 4); }
+		}
+
+		// Sideways scrolling: the labels are laid out scrollOffsetX to the left; a horizontal bar shows while the widest
+		// label (contentWidth) reaches past the node area.
+		private int scrollOffsetX;
+		private int contentWidth;
+		private bool horizontalBar;
+		private int horizontalThumbDrag = -1;
+
+		private int HorizontalBarHeight
+		{
+			get { return this.ScrollBarLook.HorizontalScrollBarHeight > 0 ? this.ScrollBarLook.HorizontalScrollBarHeight : ScrollBarWidth; }
+		}
+
+		/// <summary>The height the nodes are shown in (above the horizontal bar).</summary>
+		private int ViewHeight
+		{
+			get { return Math.Max(0, this.ClientSize.Height - (this.horizontalBar ? this.HorizontalBarHeight : 0)); }
+		}
+
+		/// <summary>The width the nodes are shown in (left of the vertical bar).</summary>
+		private int NodeAreaWidth
+		{
+			get
+			{
+				int barWidth = this.ScrollBarLook.VerticalScrollBarWidth > 0 ? this.ScrollBarLook.VerticalScrollBarWidth : ScrollBarWidth;
+				return Math.Max(0, this.ClientSize.Width - (this.contentHeight > this.ViewHeight ? barWidth : 0));
+			}
+		}
+
+		/// <summary>The thumb of the horizontal scroll bar: its length the part of the labels' width in view, its place the scroll position.</summary>
+		private Rectangle GetHorizontalThumb(Rectangle bar)
+		{
+			int total = Math.Max(1, this.contentWidth);
+			int length = Math.Min(bar.Width, Math.Max(12, bar.Width * bar.Width / total));
+			int range = Math.Max(1, total - bar.Width);
+			int left = bar.X + (bar.Width - length) * Math.Min(this.scrollOffsetX, range) / range;
+			return new Rectangle(left, bar.Y, length, bar.Height);
 		}
 
 		/// <summary>The root nodes and the children of expanded nodes, top to bottom; each one's Bounds is set to its line (its spacing, label and editor height).</summary>
@@ -752,11 +919,13 @@ namespace Infragistics.Win.UltraWinTree
 				total += heights[i];
 			}
 			this.contentHeight = total;
-			this.scrollOffset = Math.Max(0, Math.Min(this.scrollOffset, total - this.ClientSize.Height));
+			this.scrollOffset = Math.Max(0, Math.Min(this.scrollOffset, total - this.ViewHeight));
+			this.shownNodes = visible;
+			this.columnWidths.Clear();
 			int top = -this.scrollOffset;
 			for (int i = 0; i < visible.Count; i++)
 			{
-				int indent = visible[i].Level * this.Indent;
+				int indent = visible[i].Level * this.Indent - this.scrollOffsetX;
 				visible[i].Bounds = new Rectangle(indent, top, Math.Max(0, this.ClientSize.Width - indent), heights[i]);
 				top += heights[i];
 			}
@@ -809,7 +978,7 @@ namespace Infragistics.Win.UltraWinTree
 		/// <summary>What the node's label shows: in the free-form and Outlook Express views, a node with cell values shows its column set's visible cells (in the free-form view each after its column's caption unless the set's LabelPosition is None; formatted, a value list's text for its value); else its text.</summary>
 		private string GetLabelText(UltraTreeNode node)
 		{
-			UltraTreeColumnSet columnSet = this.ViewStyle == ViewStyle.FreeForm || this.ViewStyle == ViewStyle.OutlookExpress ? node.DisplayColumnSetResolved : null;
+			UltraTreeColumnSet columnSet = this.ViewStyle == ViewStyle.FreeForm || (this.ViewStyle == ViewStyle.OutlookExpress || this.ViewStyle == ViewStyle.Grid) ? node.DisplayColumnSetResolved : null;
 			if (columnSet == null)
 				return this.GetDisplayText(node);
 			List<string> parts = new List<string>();
@@ -818,16 +987,140 @@ namespace Infragistics.Win.UltraWinTree
 			{
 				object value = node.GetCellValue(column);
 				anyValue |= value != null;
-				if (!column.Visible)
+				if (!column.Visible || IsChapteredColumn(column))
 					continue;
-				int index = -1;
-				string text = value == null || value == DBNull.Value ? string.Empty
-					: column.ValueList != null ? column.ValueList.GetText(value, ref index) ?? value.ToString()
-					: value is IFormattable && !string.IsNullOrEmpty(column.Format) ? ((IFormattable)value).ToString(column.Format, null)
-					: value.ToString();
-				parts.Add(columnSet.LabelPosition == NodeLayoutLabelPosition.None || this.ViewStyle == ViewStyle.OutlookExpress ? text : (column.Text ?? column.Key) + ": " + text);
+				string text = GetCellText(node, column);
+				parts.Add(columnSet.LabelPosition == NodeLayoutLabelPosition.None || (this.ViewStyle == ViewStyle.OutlookExpress || this.ViewStyle == ViewStyle.Grid) ? text : (column.Text ?? column.Key) + ": " + text);
 			}
 			return anyValue ? string.Join("   ", parts) : this.GetDisplayText(node);
+		}
+
+		/// <summary>The cell's value as shown: formatted by the column's Format, a value list's text for its value.</summary>
+		private static string GetCellText(UltraTreeNode node, UltraTreeNodeColumn column)
+		{
+			object value = node.GetCellValue(column);
+			int index = -1;
+			return value == null || value == DBNull.Value ? string.Empty
+				: column.ValueList != null ? column.ValueList.GetText(value, ref index) ?? value.ToString()
+				: value is IFormattable && !string.IsNullOrEmpty(column.Format) ? ((IFormattable)value).ToString(column.Format, null)
+				: value.ToString();
+		}
+
+		/// <summary>A column of a bound list field that holds a list (a child band): it shows no cell.</summary>
+		private static bool IsChapteredColumn(UltraTreeNodeColumn column)
+		{
+			return column.DataType != null && typeof(System.Collections.IList).IsAssignableFrom(column.DataType);
+		}
+
+		// Cells: in the free-form and Outlook Express views a node with cell values shows the visible columns of its
+		// column set as cells side by side, each (free-form, unless the set's LabelPosition is None) after its
+		// column's caption. A column is as wide as its PreferredCellSize, else as its widest text among the shown
+		// nodes; AutoFitColumns ResizeAllColumns (Outlook Express view) stretches the cells to the tree's width.
+		private const int CellGap = 3;
+		private List<UltraTreeNode> shownNodes = new List<UltraTreeNode>();
+		private readonly Dictionary<UltraTreeNodeColumn, int> columnWidths = new Dictionary<UltraTreeNodeColumn, int>();
+
+		/// <summary>The column set whose cells the node shows, or null where it shows its text.</summary>
+		private UltraTreeColumnSet GetCellColumnSet(UltraTreeNode node)
+		{
+			UltraTreeColumnSet columnSet = this.ViewStyle == ViewStyle.FreeForm || (this.ViewStyle == ViewStyle.OutlookExpress || this.ViewStyle == ViewStyle.Grid) ? node.DisplayColumnSetResolved : null;
+			if (columnSet == null || this.GetNodeEditor(node) != null)
+				return null;
+			foreach (UltraTreeNodeColumn column in columnSet.Columns)
+				if (node.GetCellValue(column) != null)
+					return columnSet;
+			return null;
+		}
+
+		/// <summary>The widest text of the column's cells among the nodes that show its set, with the cell's padding.</summary>
+		internal int MeasureColumn(UltraTreeNodeColumn column, IEnumerable<UltraTreeNode> nodes)
+		{
+			int width = 20;
+			foreach (UltraTreeNode node in nodes)
+				if (node.DisplayColumnSetResolved == column.ColumnSet)
+					width = Math.Max(width, TextRenderer.MeasureText(GetCellText(node, column), this.Font, Size.Empty, TextFormatFlags.NoPrefix).Width + 6);
+			return width;
+		}
+
+		/// <summary>Every node of the tree, parents first.</summary>
+		internal List<UltraTreeNode> AllNodes()
+		{
+			List<UltraTreeNode> all = new List<UltraTreeNode>();
+			Stack<TreeNodesCollection> pending = new Stack<TreeNodesCollection>();
+			pending.Push(this.nodes);
+			while (pending.Count > 0)
+				foreach (UltraTreeNode node in pending.Pop())
+				{
+					all.Add(node);
+					if (node.HasNodes)
+						pending.Push(node.Nodes);
+				}
+			return all;
+		}
+
+		private sealed class CellPlace
+		{
+			public UltraTreeNodeColumn Column;
+			public string Caption;
+			public int LabelWidth, CellWidth;
+		}
+
+		/// <summary>The node's shown cells left to right: each column's caption (where labels show) and cell widths.</summary>
+		private List<CellPlace> GetCellPlaces(UltraTreeNode node, UltraTreeColumnSet columnSet, int available)
+		{
+			List<CellPlace> places = new List<CellPlace>();
+			bool labels = this.ViewStyle == ViewStyle.FreeForm && columnSet.LabelPosition != NodeLayoutLabelPosition.None;
+			int total = 0;
+			foreach (UltraTreeNodeColumn column in columnSet.Columns)
+			{
+				if (!column.Visible || IsChapteredColumn(column))
+					continue;
+				int width;
+				if (!this.columnWidths.TryGetValue(column, out width))
+				{
+					width = column.LayoutInfo.PreferredCellSize.Width > 0 ? column.LayoutInfo.PreferredCellSize.Width : this.MeasureColumn(column, this.shownNodes);
+					this.columnWidths[column] = width;
+				}
+				string caption = labels ? (column.Text ?? column.Key) + ":" : null;
+				CellPlace place = new CellPlace { Column = column, Caption = caption, LabelWidth = caption != null ? TextRenderer.MeasureText(caption, this.Font, Size.Empty, TextFormatFlags.NoPrefix).Width + 2 : 0, CellWidth = width };
+				places.Add(place);
+				total += place.LabelWidth + place.CellWidth + CellGap;
+			}
+			if ((this.ViewStyle == ViewStyle.OutlookExpress || this.ViewStyle == ViewStyle.Grid) && this.ColumnSettings.AutoFitColumns == AutoFitColumns.ResizeAllColumns && total > 0 && available > places.Count * (CellGap + 8))
+			{
+				int room = available - places.Count * CellGap, given = 0;
+				for (int i = 0; i < places.Count; i++)
+				{
+					places[i].CellWidth = i == places.Count - 1 ? room - given : (int)((long)places[i].CellWidth * room / (total - places.Count * CellGap));
+					given += places[i].CellWidth;
+				}
+			}
+			return places;
+		}
+
+		/// <summary>The element of one cell in a node's label (its context the cell): the column's caption, then the cell.</summary>
+		private sealed class NodeCellUIElement : UIElement
+		{
+			public NodeCellUIElement(UIElement parent, UltraTreeNodeCell cell, string caption, int labelWidth) : base(parent)
+			{
+				this.PrimaryContext = cell;
+				this.Caption = caption;
+				this.LabelWidth = labelWidth;
+			}
+
+			public readonly string Caption;
+			public readonly int LabelWidth;
+
+			public UltraTreeNodeCell Cell
+			{
+				get { return (UltraTreeNodeCell)this.PrimaryContext; }
+			}
+
+			/// <summary>The cell's own area, right of its caption.</summary>
+			public Rectangle CellRect
+			{
+				get { return new Rectangle(this.Rect.X + this.LabelWidth, this.Rect.Y, Math.Max(0, this.Rect.Width - this.LabelWidth), this.Rect.Height); }
+			}
 		}
 
 		/// <summary>The node's text as its editor shows it: a value-list item's text for its value, or the owner mask's leading literal text before the value.</summary>
@@ -941,7 +1234,21 @@ namespace Infragistics.Win.UltraWinTree
 			}
 		}
 
-		private const int ScrollBarWidth = 16;
+		private int ScrollBarWidth
+		{
+			get { return this.AdjustForTouchMode(16); }
+		}
+
+		/// <summary>The sizes of a node's expansion box and check box (larger under touch metrics).</summary>
+		private int ExpansionSize
+		{
+			get { return this.AdjustForTouchMode(9); }
+		}
+
+		private int CheckSize
+		{
+			get { return this.AdjustForTouchMode(13); }
+		}
 
 		/// <summary>Asks the creation filter before an element's children are made (true skips the tree's own), makes them, asks it after, then does the same for each child still there.</summary>
 		private void CreateElements(UIElement element)
@@ -963,13 +1270,32 @@ namespace Infragistics.Win.UltraWinTree
 			if (element is TreeUIElement)
 			{
 				List<UltraTreeNode> visible = this.GetVisibleNodes();
-				bool scroll = this.contentHeight > this.ClientSize.Height;
-				// The bar is as wide as the ScrollBarLook says (0: the usual width).
+				// The bars are as wide as the ScrollBarLook says (0: the usual width). A horizontal bar shows while the
+				// widest label reaches past the node area.
 				int barWidth = this.ScrollBarLook.VerticalScrollBarWidth > 0 ? this.ScrollBarLook.VerticalScrollBarWidth : ScrollBarWidth;
+				int barHeight = this.HorizontalBarHeight;
+				int widest = 0;
+				foreach (UltraTreeNode node in visible)
+					widest = Math.Max(widest, this.GetLabelBounds(node).Right + this.scrollOffsetX);
+				this.contentWidth = widest;
+				bool scroll = this.contentHeight > rect.Height;
+				bool hscroll = widest > rect.Width - (scroll ? barWidth : 0);
+				scroll = this.contentHeight > rect.Height - (hscroll ? barHeight : 0);
+				hscroll = widest > rect.Width - (scroll ? barWidth : 0);
 				int width = Math.Max(0, rect.Width - (scroll ? barWidth : 0));
-				element.ChildElements.Add(new NodeClientAreaUIElement(element) { Rect = new Rectangle(rect.X, rect.Y, width, rect.Height) });
+				int height = Math.Max(0, rect.Height - (hscroll ? barHeight : 0));
+				int maxOffsetX = Math.Max(0, widest - width);
+				if (hscroll != this.horizontalBar || this.scrollOffsetX > maxOffsetX)
+				{
+					this.horizontalBar = hscroll;
+					this.scrollOffsetX = Math.Min(this.scrollOffsetX, maxOffsetX);
+					this.GetVisibleNodes();
+				}
+				element.ChildElements.Add(new NodeClientAreaUIElement(element) { Rect = new Rectangle(rect.X, rect.Y, width, height) });
 				if (scroll)
-					element.ChildElements.Add(new VerticalScrollbarUIElement(element) { Rect = new Rectangle(rect.X + width, rect.Y, rect.Width - width, rect.Height) });
+					element.ChildElements.Add(new VerticalScrollbarUIElement(element) { Rect = new Rectangle(rect.X + width, rect.Y, rect.Width - width, height) });
+				if (hscroll)
+					element.ChildElements.Add(new HorizontalScrollbarUIElement(element) { Rect = new Rectangle(rect.X, rect.Y + height, width, rect.Height - height) });
 			}
 			else if (element is NodeClientAreaUIElement)
 			{
@@ -994,9 +1320,9 @@ namespace Infragistics.Win.UltraWinTree
 			{
 				UltraTreeNode node = (UltraTreeNode)element.GetContext(typeof(UltraTreeNode), true);
 				if (!this.GetExpansionBounds(node).IsEmpty)
-					element.ChildElements.Add(new ExpansionIndicatorUIElement(element) { Rect = new Rectangle(rect.X + 3, rect.Y + (rect.Height - 9) / 2, 9, 9) });
+					element.ChildElements.Add(new ExpansionIndicatorUIElement(element) { Rect = new Rectangle(rect.X + 3, rect.Y + (rect.Height - this.ExpansionSize) / 2, this.ExpansionSize, this.ExpansionSize) });
 				if (this.ShowsCheck(node))
-					element.ChildElements.Add(new NodeCheckBoxUIElement(element) { Rect = new Rectangle(rect.X + NodeIndent, rect.Y + (rect.Height - 13) / 2, 13, 13) });
+					element.ChildElements.Add(new NodeCheckBoxUIElement(element) { Rect = new Rectangle(rect.X + NodeIndent, rect.Y + (rect.Height - this.CheckSize) / 2, this.CheckSize, this.CheckSize) });
 			}
 			else if (element is NodeSelectableAreaUIElement)
 			{
@@ -1006,6 +1332,18 @@ namespace Infragistics.Win.UltraWinTree
 				if (image != null)
 					element.ChildElements.Add(new ImageUIElement(element, image) { Rect = new Rectangle(rect.X, rect.Y + (rect.Height - 16) / 2, 16, 16) });
 				element.ChildElements.Add(new NodeTextUIElement(element) { Rect = new Rectangle(rect.X + imageWidth, rect.Y, Math.Max(0, rect.Width - imageWidth), rect.Height), Text = this.GetLabelText(node) });
+			}
+			else if (element is NodeTextUIElement)
+			{
+				UltraTreeNode node = (UltraTreeNode)element.GetContext(typeof(UltraTreeNode), true);
+				UltraTreeColumnSet columnSet = node != null ? this.GetCellColumnSet(node) : null;
+				int x = rect.X;
+				if (columnSet != null)
+					foreach (CellPlace place in this.GetCellPlaces(node, columnSet, this.NodeAreaWidth - rect.X))
+					{
+						element.ChildElements.Add(new NodeCellUIElement(element, node.Cells[place.Column], place.Caption, place.LabelWidth) { Rect = new Rectangle(x, rect.Y, place.LabelWidth + place.CellWidth, rect.Height) });
+						x += place.LabelWidth + place.CellWidth + CellGap;
+					}
 			}
 		}
 
@@ -1041,13 +1379,21 @@ namespace Infragistics.Win.UltraWinTree
 			Size editorSize = this.GetEditorElementSize(node);
 			if (editorSize.Width > 0)
 				return new Rectangle(textX, top, editorSize.Width, height);
+			UltraTreeColumnSet columnSet = this.GetCellColumnSet(node);
+			if (columnSet != null)
+			{
+				int cellsWidth = 0;
+				foreach (CellPlace place in this.GetCellPlaces(node, columnSet, this.NodeAreaWidth - textX))
+					cellsWidth += place.LabelWidth + place.CellWidth + CellGap;
+				return new Rectangle(textX, top, cellsWidth, height);
+			}
 			int maxWidth = this.ResolveSetting(node, o => o.MaxLabelWidth, 0);
 			bool multiline = this.ResolveSetting(node, o => o.Multiline, DefaultableBoolean.Default) == DefaultableBoolean.True;
 			Size textSize = TextRenderer.MeasureText(multiline ? this.GetLabelText(node) : OneLine(this.GetLabelText(node)), this.Font, new Size(multiline && maxWidth > 0 ? maxWidth : int.MaxValue, 0), (multiline ? TextFormatFlags.WordBreak : TextFormatFlags.SingleLine) | TextFormatFlags.NoPrefix);
 			int width = textSize.Width + 4 + (this.ShowsEditorButton(node) ? 16 : 0);
 			if (maxWidth > 0)
 				width = Math.Min(width, maxWidth);
-			return new Rectangle(textX, top, Math.Max(0, Math.Min(width, this.ClientSize.Width - textX)), height);
+			return new Rectangle(textX, top, Math.Max(0, width), height);
 		}
 
 		private const int NodeImageWidth = 18;
@@ -1240,8 +1586,8 @@ namespace Infragistics.Win.UltraWinTree
 			this.GetVisibleNodes();
 			if (node.Bounds.Top < 0)
 				this.scrollOffset += node.Bounds.Top;
-			else if (node.Bounds.Bottom > this.ClientSize.Height)
-				this.scrollOffset += Math.Min(node.Bounds.Top, node.Bounds.Bottom - this.ClientSize.Height);
+			else if (node.Bounds.Bottom > this.ViewHeight)
+				this.scrollOffset += Math.Min(node.Bounds.Top, node.Bounds.Bottom - this.ViewHeight);
 			this.GetVisibleNodes();
 		}
 
@@ -1250,11 +1596,13 @@ namespace Infragistics.Win.UltraWinTree
 			return keyData == Keys.F2 || base.IsInputKey(keyData);
 		}
 
-		/// <summary>F2 edits the active node's label.</summary>
+		/// <summary>F2 edits the active cell, else the active node's label.</summary>
 		protected override void OnKeyDown(KeyEventArgs e)
 		{
 			base.OnKeyDown(e);
-			if (e.KeyCode == Keys.F2 && this.activeNode != null)
+			if (e.KeyCode == Keys.F2 && this.activeCell != null && this.activeCell.Node == this.activeNode)
+				e.Handled = this.BeginCellEdit(this.activeCell);
+			else if (e.KeyCode == Keys.F2 && this.activeNode != null)
 				e.Handled = this.BeginLabelEdit(this.activeNode);
 		}
 
@@ -1276,7 +1624,7 @@ namespace Infragistics.Win.UltraWinTree
 			Rectangle line = node.Bounds;
 			ShowExpansionIndicator indicator = this.ResolveSetting(node, o => o.ShowExpansionIndicator, ShowExpansionIndicator.Default);
 			bool shown = indicator != ShowExpansionIndicator.Never && (node.HasNodes || indicator == ShowExpansionIndicator.Always || (indicator == ShowExpansionIndicator.CheckOnExpand && !node.Expanded));
-			return shown ? new Rectangle(line.X + 3, line.Y + (line.Height - 9) / 2, 9, 9) : Rectangle.Empty;
+			return shown ? new Rectangle(line.X + 3, line.Y + (line.Height - this.ExpansionSize) / 2, this.ExpansionSize, this.ExpansionSize) : Rectangle.Empty;
 		}
 
 		/// <summary>Raised before a node expands; a cancel keeps it collapsed.</summary>
@@ -1315,7 +1663,7 @@ namespace Infragistics.Win.UltraWinTree
 		private Rectangle GetCheckBoxBounds(UltraTreeNode node)
 		{
 			Rectangle line = node.Bounds;
-			return this.ShowsCheck(node) ? new Rectangle(line.X + NodeIndent, line.Y + (line.Height - 13) / 2, 13, 13) : Rectangle.Empty;
+			return this.ShowsCheck(node) ? new Rectangle(line.X + NodeIndent, line.Y + (line.Height - this.CheckSize) / 2, this.CheckSize, this.CheckSize) : Rectangle.Empty;
 		}
 
 		/// <summary>The node's own setting, then its level's, then the tree's.</summary>
@@ -1376,6 +1724,19 @@ namespace Infragistics.Win.UltraWinTree
 			{
 				graphics.DrawImage(((ImageUIElement)element).Image, element.Rect);
 			}
+			else if (element is NodeCellUIElement)
+			{
+				this.PaintCell(graphics, (NodeCellUIElement)element);
+			}
+			else if (element is HorizontalScrollbarUIElement)
+			{
+				Rectangle bar = element.Rect;
+				graphics.FillRectangle(SystemBrushes.ScrollBar, bar);
+				Rectangle thumb = this.GetHorizontalThumb(bar);
+				ControlPaint.DrawBorder(graphics, thumb, SystemColors.ControlDark, ButtonBorderStyle.Solid);
+				thumb.Inflate(-1, -1);
+				graphics.FillRectangle(SystemBrushes.ControlDark, thumb);
+			}
 			else if (element is VerticalScrollbarUIElement)
 			{
 				Rectangle bar = element.Rect;
@@ -1400,8 +1761,8 @@ namespace Infragistics.Win.UltraWinTree
 		private Rectangle GetScrollThumb(Rectangle bar)
 		{
 			int total = Math.Max(1, this.contentHeight);
-			int length = Math.Max(12, bar.Height * this.ClientSize.Height / total);
-			int range = Math.Max(1, total - this.ClientSize.Height);
+			int length = Math.Max(12, bar.Height * this.ViewHeight / total);
+			int range = Math.Max(1, total - this.ViewHeight);
 			int top = bar.Y + (bar.Height - length) * Math.Min(this.scrollOffset, range) / range;
 			return new Rectangle(bar.X, top, bar.Width, length);
 		}
@@ -1448,11 +1809,271 @@ namespace Infragistics.Win.UltraWinTree
 				ControlPaint.DrawComboButton(graphics, button, ButtonState.Flat);
 				textBounds.Width = Math.Max(0, textBounds.Width - 16);
 			}
-			if (this.FilterDraws(DrawPhase.BeforeDrawForeground, element, appearance))
+			if (this.FilterDraws(DrawPhase.BeforeDrawForeground, element, appearance) || element.ChildElements.Count > 0)
 				return;
 			bool multiline = this.ResolveSetting(node, o => o.Multiline, DefaultableBoolean.Default) == DefaultableBoolean.True;
 			TextRenderer.DrawText(graphics, multiline ? element.Text : OneLine(element.Text), this.Font, textBounds, appearance.ForeColor.IsEmpty ? this.ForeColor : appearance.ForeColor,
 				TextFormatFlags.Left | TextFormatFlags.NoPrefix | TextFormatFlags.EndEllipsis | (multiline ? TextFormatFlags.WordBreak | TextFormatFlags.Top : TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine));
+		}
+
+		/// <summary>A cell: its caption (where labels show) in the node's colour, then its value on the cell's resolved appearance, with the border its BorderStyleCell asks for; the active cell has a focus rectangle while the tree has the focus.</summary>
+		private void PaintCell(Graphics graphics, NodeCellUIElement element)
+		{
+			UltraTreeNodeCell cell = element.Cell;
+			AppearanceData nodeAppearance = new AppearanceData();
+			AppearancePropFlags nodeRequested = AppearancePropFlags.ForeColor;
+			this.ResolveNodeAppearance(cell.Node, ref nodeAppearance, ref nodeRequested);
+			Color nodeForeColor = nodeAppearance.ForeColor.IsEmpty ? this.ForeColor : nodeAppearance.ForeColor;
+			TextFormatFlags flags = TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.NoPrefix;
+			if (element.LabelWidth > 0)
+				TextRenderer.DrawText(graphics, element.Caption, this.Font, new Rectangle(element.Rect.X, element.Rect.Y, element.LabelWidth, element.Rect.Height), nodeForeColor, flags);
+			Rectangle rect = element.CellRect;
+			if (rect.Width <= 0 || rect.Height <= 0)
+				return;
+			AppearanceData appearance = new AppearanceData();
+			AppearancePropFlags requested = AppearancePropFlags.BackColor | AppearancePropFlags.ForeColor | AppearancePropFlags.BorderColor;
+			this.ResolveCellAppearance(cell, ref appearance, ref requested);
+			if (!appearance.BackColor.IsEmpty)
+			{
+				bool vertical = appearance.BackGradientStyle.ToString().Contains("Vertical"), horizontal = appearance.BackGradientStyle.ToString().Contains("Horizontal");
+				using (Brush brush = !appearance.BackColor2.IsEmpty && (vertical || horizontal)
+					? (Brush)new System.Drawing.Drawing2D.LinearGradientBrush(rect, appearance.BackColor, appearance.BackColor2, vertical ? System.Drawing.Drawing2D.LinearGradientMode.Vertical : System.Drawing.Drawing2D.LinearGradientMode.Horizontal)
+					: new SolidBrush(appearance.BackColor))
+					graphics.FillRectangle(brush, rect);
+			}
+			UIElementBorderStyle borderStyle = this.ResolveBorderStyleCell(cell.Column);
+			if (borderStyle != UIElementBorderStyle.Default && borderStyle != UIElementBorderStyle.None)
+			{
+				using (Pen pen = new Pen(appearance.BorderColor.IsEmpty ? SystemColors.ControlDark : appearance.BorderColor))
+				{
+					if (borderStyle == UIElementBorderStyle.Dotted)
+						pen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot;
+					graphics.DrawRectangle(pen, rect.X, rect.Y, rect.Width - 1, rect.Height - 1);
+				}
+			}
+			using (Font font = appearance.CreateFont(this.Font))
+				TextRenderer.DrawText(graphics, GetCellText(cell.Node, cell.Column), font ?? this.Font, Rectangle.Inflate(rect, -2, 0), appearance.ForeColor.IsEmpty ? nodeForeColor : appearance.ForeColor, flags | TextFormatFlags.EndEllipsis);
+			if (cell == this.activeCell && this.Focused)
+				ControlPaint.DrawFocusRectangle(graphics, rect);
+		}
+
+		/// <summary>The cell's appearance: while it is the active cell, the active cell appearance of its column, its column set and the tree's column settings; then its own, its column's, its column set's and the column settings' cell appearance.</summary>
+		private void ResolveCellAppearance(UltraTreeNodeCell cell, ref AppearanceData appearance, ref AppearancePropFlags requested)
+		{
+			UltraTreeColumnSet columnSet = cell.Column.ColumnSet;
+			if (cell == this.activeCell)
+			{
+				this.MergeWatched(ref appearance, cell.Column.ActiveCellAppearance, ref requested);
+				if (columnSet != null)
+					this.MergeWatched(ref appearance, columnSet.ActiveCellAppearance, ref requested);
+				this.MergeWatched(ref appearance, this.ColumnSettings.ActiveCellAppearance, ref requested);
+			}
+			if (cell.OwnAppearance != null)
+				this.MergeWatched(ref appearance, cell.OwnAppearance, ref requested);
+			this.MergeWatched(ref appearance, cell.Column.CellAppearance, ref requested);
+			if (columnSet != null)
+				this.MergeWatched(ref appearance, columnSet.CellAppearance, ref requested);
+			this.MergeWatched(ref appearance, this.ColumnSettings.CellAppearance, ref requested);
+		}
+
+		/// <summary>The first set of the column's, its column set's and the column settings' BorderStyleCell.</summary>
+		private UIElementBorderStyle ResolveBorderStyleCell(UltraTreeNodeColumn column)
+		{
+			UIElementBorderStyle style = column.BorderStyleCell;
+			if (style == UIElementBorderStyle.Default && column.ColumnSet != null)
+				style = column.ColumnSet.BorderStyleCell;
+			return style == UIElementBorderStyle.Default ? this.ColumnSettings.BorderStyleCell : style;
+		}
+
+		// Cell editing: a text box over the cell while it is edited.
+		private TextBox cellEditor;
+		private UltraTreeNodeCell editCell;
+		private System.Windows.Forms.ToolTip cellTip;
+		private UltraTreeNodeCell tipCell;
+
+		/// <summary>Whether the cell can be edited: the first set of the cell's AllowEdit and its node's, column's, column set's and the column settings' AllowCellEdit; none set: Disabled.</summary>
+		internal AllowCellEdit ResolveAllowCellEdit(UltraTreeNodeCell cell)
+		{
+			UltraTreeColumnSet columnSet = cell.Column.ColumnSet;
+			foreach (AllowCellEdit value in new[] { cell.AllowEdit, cell.Node.AllowCellEdit, cell.Column.AllowCellEdit, columnSet != null ? columnSet.AllowCellEdit : AllowCellEdit.Default, this.ColumnSettings.AllowCellEdit })
+				if (value != AllowCellEdit.Default)
+					return value;
+			return AllowCellEdit.Disabled;
+		}
+
+		/// <summary>The shown element of the cell (laid out now), or null.</summary>
+		private NodeCellUIElement FindCellElement(UltraTreeNodeCell cell)
+		{
+			return this.LaidOutElements().GetDescendant(typeof(NodeCellUIElement), cell) as NodeCellUIElement;
+		}
+
+		/// <summary>Makes the cell active and edits it in a text box over it (its column's MaxLength; read-only for ReadOnly) when it is shown and AllowCellEdit resolves to Full or ReadOnly; false otherwise.</summary>
+		internal bool BeginCellEdit(UltraTreeNodeCell cell)
+		{
+			this.EndCellEdit(false);
+			this.EndLabelEdit(false);
+			AllowCellEdit allow = cell != null && cell.Node.Control == this ? this.ResolveAllowCellEdit(cell) : AllowCellEdit.Disabled;
+			if (allow != AllowCellEdit.Full && allow != AllowCellEdit.ReadOnly)
+				return false;
+			this.EnsureVisible(cell.Node);
+			NodeCellUIElement element = this.FindCellElement(cell);
+			if (element == null)
+				return false;
+			Rectangle rect = element.CellRect;
+			// A cell past either side of the node area is scrolled into view first.
+			int shift = rect.Right > this.NodeAreaWidth ? Math.Min(rect.X, rect.Right - this.NodeAreaWidth) : Math.Min(0, rect.X);
+			if (shift != 0)
+			{
+				this.scrollOffsetX = Math.Max(0, this.scrollOffsetX + shift);
+				this.GetVisibleNodes();
+				element = this.FindCellElement(cell);
+				rect = element.CellRect;
+			}
+			object value = cell.Value;
+			TextBox box = new TextBox { Text = value == null || value == DBNull.Value ? string.Empty : Convert.ToString(value, System.Globalization.CultureInfo.CurrentCulture), ReadOnly = allow == AllowCellEdit.ReadOnly, BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle, Font = this.Font, AcceptsTab = true };
+			if (cell.Column.MaxLength > 0)
+				box.MaxLength = cell.Column.MaxLength;
+			box.Bounds = new Rectangle(rect.X, rect.Y, Math.Max(rect.Width, 40), Math.Max(rect.Height, box.PreferredSize.Height));
+			box.PreviewKeyDown += (sender, e) => e.IsInputKey |= e.KeyCode == Keys.Tab;
+			box.KeyDown += this.OnCellEditorKeyDown;
+			box.LostFocus += this.OnCellEditorLostFocus;
+			this.cellEditor = box;
+			this.editCell = cell;
+			this.ActiveCell = cell;
+			this.Controls.Add(box);
+			box.Focus();
+			box.SelectAll();
+			return true;
+		}
+
+		/// <summary>The cell being edited, or null.</summary>
+		internal UltraTreeNodeCell EditCell
+		{
+			get { return this.editCell; }
+		}
+
+		/// <summary>The text box the cell is being edited in, or null.</summary>
+		internal TextBox CellEditor
+		{
+			get { return this.cellEditor; }
+		}
+
+		/// <summary>Ends the cell's edit; unless cancelled (or read-only) the cell takes the text as a value of its column's data type (text that doesn't convert is dropped) and a bound node's item the value of its field.</summary>
+		internal void EndCellEdit(bool cancel)
+		{
+			TextBox box = this.cellEditor;
+			UltraTreeNodeCell cell = this.editCell;
+			if (box == null)
+				return;
+			this.cellEditor = null;
+			this.editCell = null;
+			box.LostFocus -= this.OnCellEditorLostFocus;
+			if (!cancel && !box.ReadOnly)
+			{
+				object old = cell.Value;
+				Type type = cell.Column.DataType ?? (old != null && old != DBNull.Value ? old.GetType() : typeof(string));
+				object value = null;
+				bool converted = true;
+				try
+				{
+					value = box.Text.Length == 0 && type != typeof(string) ? (object)DBNull.Value
+						: System.ComponentModel.TypeDescriptor.GetConverter(type).ConvertFromString(null, System.Globalization.CultureInfo.CurrentCulture, box.Text);
+				}
+				catch (Exception ex) when (ex is FormatException || ex is NotSupportedException || ex.InnerException is FormatException || ex.InnerException is OverflowException)
+				{
+					converted = false;
+				}
+				if (converted)
+				{
+					cell.Value = value;
+					System.ComponentModel.PropertyDescriptor field = cell.Node.ListObject != null ? System.ComponentModel.TypeDescriptor.GetProperties(cell.Node.ListObject).Find(cell.Column.Key, false) : null;
+					if (field != null && !field.IsReadOnly)
+					{
+						field.SetValue(cell.Node.ListObject, value);
+						if (cell.Node.ListObject is System.ComponentModel.IEditableObject)
+							((System.ComponentModel.IEditableObject)cell.Node.ListObject).EndEdit();
+					}
+				}
+			}
+			this.Controls.Remove(box);
+			box.Dispose();
+			this.Invalidate();
+		}
+
+		/// <summary>Escape drops the edit, Enter keeps it; Tab keeps it and (TabNavigation NextControl) moves to the next control, else edits the next editable cell (Shift: the one before).</summary>
+		private void OnCellEditorKeyDown(object sender, KeyEventArgs e)
+		{
+			UltraTreeNodeCell cell = this.editCell;
+			if (e.KeyCode == Keys.Escape || e.KeyCode == Keys.Enter)
+			{
+				e.Handled = e.SuppressKeyPress = true;
+				this.EndCellEdit(e.KeyCode == Keys.Escape);
+				this.Focus();
+			}
+			else if (e.KeyCode == Keys.Tab && cell != null)
+			{
+				e.Handled = e.SuppressKeyPress = true;
+				this.EndCellEdit(false);
+				if (this.ColumnSettings.TabNavigation != TabNavigation.NextControl)
+				{
+					// The shown cells in order, node by node.
+					List<UltraTreeNodeCell> cells = new List<UltraTreeNodeCell>();
+					foreach (UltraTreeNode node in this.GetVisibleNodes())
+					{
+						UltraTreeColumnSet columnSet = this.GetCellColumnSet(node);
+						if (columnSet != null)
+							foreach (CellPlace place in this.GetCellPlaces(node, columnSet, 0))
+								cells.Add(node.Cells[place.Column]);
+					}
+					int index = cells.IndexOf(cell);
+					for (int i = index + (e.Shift ? -1 : 1); index >= 0 && i >= 0 && i < cells.Count; i += e.Shift ? -1 : 1)
+					{
+						AllowCellEdit allow = this.ResolveAllowCellEdit(cells[i]);
+						if (allow == AllowCellEdit.Full || allow == AllowCellEdit.ReadOnly)
+						{
+							this.ActiveNode = cells[i].Node;
+							this.BeginCellEdit(cells[i]);
+							return;
+						}
+					}
+				}
+				if (this.Parent != null)
+					this.Parent.SelectNextControl(this, !e.Shift, true, true, true);
+			}
+		}
+
+		private void OnCellEditorLostFocus(object sender, EventArgs e)
+		{
+			if (sender == this.cellEditor)
+				this.EndCellEdit(false);
+		}
+
+		/// <summary>Over a cell whose text is cut off, a tip shows the text unless TipStyleCell (the first set of the column's, its column set's and the column settings') is Hide.</summary>
+		private void UpdateCellTip(Point point, UltraTreeNode hover)
+		{
+			UltraTreeNode node;
+			NodeCellUIElement element = hover != null && this.cellEditor == null && this.GetCellColumnSet(hover) != null ? this.ElementAt(point, out node) as NodeCellUIElement : null;
+			UltraTreeNodeCell cell = element != null ? element.Cell : null;
+			string text = cell != null ? GetCellText(cell.Node, cell.Column) : null;
+			if (cell != null)
+			{
+				TipStyleCell style = cell.Column.TipStyleCell;
+				if (style == TipStyleCell.Default && cell.Column.ColumnSet != null)
+					style = cell.Column.ColumnSet.TipStyleCell;
+				if (style == TipStyleCell.Default)
+					style = this.ColumnSettings.TipStyleCell;
+				if (style == TipStyleCell.Hide || TextRenderer.MeasureText(text, this.Font, Size.Empty, TextFormatFlags.NoPrefix).Width <= element.CellRect.Width - 4)
+					cell = null;
+			}
+			if (cell == this.tipCell)
+				return;
+			this.tipCell = cell;
+			if (this.cellTip == null)
+				this.cellTip = new System.Windows.Forms.ToolTip();
+			if (cell == null)
+				this.cellTip.Hide(this);
+			else
+				this.cellTip.Show(text, this, element.CellRect.X, element.CellRect.Bottom + 2);
 		}
 
 		/// <summary>The element under the point and the node it belongs to (null where none).</summary>
@@ -1469,8 +2090,22 @@ namespace Infragistics.Win.UltraWinTree
 			this.Focus();
 			this.dragNode = null;
 			this.thumbDrag = -1;
+			this.horizontalThumbDrag = -1;
 			UltraTreeNode elementNode;
 			UIElement element = this.ElementAt(e.Location, out elementNode);
+			if (element is HorizontalScrollbarUIElement && e.Button == MouseButtons.Left)
+			{
+				// A press on the thumb drags it; beside it scrolls by a page.
+				Rectangle thumb = this.GetHorizontalThumb(element.Rect);
+				if (thumb.Contains(e.Location))
+					this.horizontalThumbDrag = e.X - thumb.X;
+				else
+					this.scrollOffsetX = Math.Max(0, this.scrollOffsetX + (e.X < thumb.X ? -1 : 1) * Math.Max(20, element.Rect.Width - 20));
+				this.horizontalBarRect = element.Rect;
+				this.Invalidate();
+				base.OnMouseDown(e);
+				return;
+			}
 			if (element is VerticalScrollbarUIElement && e.Button == MouseButtons.Left)
 			{
 				// A press on the thumb drags it; above or below it scrolls by a page.
@@ -1478,7 +2113,7 @@ namespace Infragistics.Win.UltraWinTree
 				if (thumb.Contains(e.Location))
 					this.thumbDrag = e.Y - thumb.Y;
 				else
-					this.scrollOffset += (e.Y < thumb.Y ? -1 : 1) * Math.Max(this.NodeHeight, this.ClientSize.Height - this.NodeHeight);
+					this.scrollOffset += (e.Y < thumb.Y ? -1 : 1) * Math.Max(this.NodeHeight, this.ViewHeight - this.NodeHeight);
 				this.Invalidate();
 				base.OnMouseDown(e);
 				return;
@@ -1510,8 +2145,26 @@ namespace Infragistics.Win.UltraWinTree
 					}
 					this.Invalidate();
 				}
+				else if (element is NodeCellUIElement && elementNode == node)
+				{
+					// A click on a cell makes it active; with CellClickAction EditCell, or on the active cell, it edits it.
+					UltraTreeNodeCell cell = ((NodeCellUIElement)element).Cell;
+					bool wasActive = cell == this.activeCell && node == this.activeNode;
+					this.ActiveNode = node;
+					if (this.ResolveSetting(node, o => o.SelectionType, SelectType.Default) != SelectType.None)
+						node.Selected = true;
+					this.ActiveCell = cell;
+					if (e.Clicks == 1 && (wasActive || this.ResolveSetting(node, o => o.CellClickAction, CellClickAction.Default) == CellClickAction.EditCell) && this.BeginCellEdit(cell))
+					{
+						base.OnMouseDown(e);
+						return;
+					}
+					this.dragNode = node;
+					this.dragStart = e.Location;
+				}
 				else
 				{
+					this.ActiveCell = null;
 					// A click on the label of the node that is already active edits the label.
 					if (node == this.activeNode && e.Clicks == 1 && element is NodeTextUIElement && elementNode == node && this.BeginLabelEdit(node))
 					{
@@ -1539,12 +2192,24 @@ namespace Infragistics.Win.UltraWinTree
 				this.hotNode = hover;
 				this.Invalidate();
 			}
+			if (this.horizontalThumbDrag >= 0 && e.Button == MouseButtons.Left)
+			{
+				// The thumb follows the pointer; the labels scroll in proportion.
+				Rectangle bar = this.horizontalBarRect;
+				int range = Math.Max(0, this.contentWidth - bar.Width);
+				int track = Math.Max(1, bar.Width - this.GetHorizontalThumb(bar).Width);
+				this.scrollOffsetX = Math.Max(0, Math.Min(range, (e.X - this.horizontalThumbDrag - bar.X) * range / track));
+				this.Invalidate();
+				return;
+			}
+			if (e.Button == MouseButtons.None)
+				this.UpdateCellTip(e.Location, hover);
 			if (this.thumbDrag >= 0 && e.Button == MouseButtons.Left)
 			{
 				// The thumb follows the pointer; the nodes scroll in proportion.
-				int range = Math.Max(0, this.contentHeight - this.ClientSize.Height);
-				Rectangle thumb = this.GetScrollThumb(this.ClientRectangle);
-				int track = Math.Max(1, this.ClientSize.Height - thumb.Height);
+				int range = Math.Max(0, this.contentHeight - this.ViewHeight);
+				Rectangle thumb = this.GetScrollThumb(new Rectangle(0, 0, 0, this.ViewHeight));
+				int track = Math.Max(1, this.ViewHeight - thumb.Height);
 				this.scrollOffset = Math.Max(0, Math.Min(range, (e.Y - this.thumbDrag) * range / track));
 				this.Invalidate();
 				return;
@@ -1560,10 +2225,13 @@ namespace Infragistics.Win.UltraWinTree
 				this.OnSelectionDragStart(EventArgs.Empty);
 		}
 
+		private Rectangle horizontalBarRect;
+
 		protected override void OnMouseUp(MouseEventArgs e)
 		{
 			this.dragNode = null;
 			this.thumbDrag = -1;
+			this.horizontalThumbDrag = -1;
 			base.OnMouseUp(e);
 		}
 

@@ -3,13 +3,30 @@ namespace Infragistics.Win.UltraWinTree
 {
 	public class UltraTreeColumnSettings
 	{
-		public ShowBandNodes ShowBandNodes { get; set; }
+		private ShowBandNodes showBandNodes;
+		private readonly UltraTree tree;
 		private readonly UltraTreeColumnSet rootColumnSet = new UltraTreeColumnSet();
 		private Appearance cellAppearance;
 
 		internal UltraTreeColumnSettings(UltraTree tree)
 		{
+			this.tree = tree;
 			this.rootColumnSet.Control = tree;
+			this.ColumnSets.Tree = tree;
+		}
+
+		/// <summary>When a bound tree shows a node for each child band of a data node (Always: for every band; Default: where a node has more than one band); a change binds the tree again.</summary>
+		public ShowBandNodes ShowBandNodes
+		{
+			get { return this.showBandNodes; }
+			set
+			{
+				if (this.showBandNodes == value)
+					return;
+				this.showBandNodes = value;
+				if (this.tree != null)
+					this.tree.BindData();
+			}
 		}
 
 		/// <summary>The column sets the designer or the code adds.</summary>
@@ -23,7 +40,19 @@ namespace Infragistics.Win.UltraWinTree
 
 		public UIElementBorderStyle BorderStyleCell { get; set; }
 		public NodeLayoutLabelPosition LabelPosition { get; set; }
-		public AutoFitColumns AutoFitColumns { get; set; }
+		private AutoFitColumns autoFitColumns;
+
+		/// <summary>ResizeAllColumns stretches the cells of the Outlook Express view to the tree's width (a change draws the tree again).</summary>
+		public AutoFitColumns AutoFitColumns
+		{
+			get { return this.autoFitColumns; }
+			set
+			{
+				this.autoFitColumns = value;
+				if (this.tree != null)
+					this.tree.Invalidate();
+			}
+		}
 		public AllowCellEdit AllowCellEdit { get; set; }
 		public TabNavigation TabNavigation { get; set; }
 		public TipStyleCell TipStyleCell { get; set; }

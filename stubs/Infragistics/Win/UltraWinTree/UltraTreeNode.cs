@@ -8,7 +8,8 @@ namespace Infragistics.Win.UltraWinTree
 	public class UltraTreeNode
 	{
 		public string BandName { get; internal set; }
-		public bool IsBandNode { get { return false; } }
+		/// <summary>Whether the node stands for a child band of its parent's data item (its child nodes are the band's items).</summary>
+		public bool IsBandNode { get; internal set; }
 		public object DataKey { get; set; }
 		public object ListObject { get; internal set; }
 		private TreeNodesCollection nodes;

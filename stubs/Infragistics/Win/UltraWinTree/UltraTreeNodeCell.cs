@@ -22,6 +22,12 @@ namespace Infragistics.Win.UltraWinTree
 			set { this.Node.SetCellValue(this.Column, value); }
 		}
 
+		/// <summary>The cell's own appearance, or null while none was made.</summary>
+		internal Appearance OwnAppearance
+		{
+			get { return this.appearance; }
+		}
+
 		public Appearance Appearance
 		{
 			get { return this.appearance ?? (this.appearance = new Appearance()); }

@@ -10,8 +10,18 @@ namespace Infragistics.Win.UltraWinTree
 		private Appearance cellAppearance = null;
 		public string Format { get; set; }
 		public IValueList ValueList { get; set; }
-		public void PerformAutoResize() { /* a plain stand-in: the column keeps its width */ }
-		public void PerformAutoResize(ColumnAutoSizeMode autoSizeMode) { /* a plain stand-in: the column keeps its width */ }
+		/// <summary>Makes the column's cells as wide as the widest of its cells' texts (the preferred cell width; its height is kept).</summary>
+		public void PerformAutoResize()
+		{
+			UltraTree tree = this.Control;
+			if (tree == null)
+				return;
+			this.LayoutInfo.PreferredCellSize = new Size(tree.MeasureColumn(this, tree.AllNodes()), this.LayoutInfo.PreferredCellSize.Height);
+			tree.Invalidate();
+		}
+
+		/// <summary>As PerformAutoResize (the widths of every node's cells are measured).</summary>
+		public void PerformAutoResize(ColumnAutoSizeMode autoSizeMode) { this.PerformAutoResize(); }
 		private ColumnSettingsResolved settingsResolved;
 		private ColumnMetrics metrics;
 		private CellLayoutItem cellLayoutItem;

@@ -6,6 +6,8 @@ namespace Infragistics.Win.UltraWinTree
 		Default,
 		Standard,
 		OutlookExpress,
+		/// <summary>Shown with the nodes' columns as the OutlookExpress style shows them.</summary>
+		Grid,
 		FreeForm,
 		CrossTabView,
 	}

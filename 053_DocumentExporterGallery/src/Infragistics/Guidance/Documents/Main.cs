@@ -1190,7 +1190,7 @@ namespace Infragistics.Guidance.Documents
             // not.
             itemTotalPrice = unitPrice * itemQty;
             // The first row's values are drawn before the loop starts. Each pass therefore writes
-            // the values prepared before it, then draws the next ones.
+            // the values prepared before it, then, while another row follows, draws the next ones.
             grandTotalPrice = itemTotalPrice;
 
             int qty = 50;
@@ -1248,7 +1248,7 @@ namespace Infragistics.Guidance.Documents
                 dText4.AddContent(itemTotalPrice.ToString("#,#0.00"));
                 dText4.Alignment = TextAlignment.Right;
 
-                if (i < qty)
+                if (i < qty - 1)
                 {
                     itemQty = rnd.Next(5) + 1;
                     unitPrice = (decimal)(rnd.Next(500) +

@@ -22,7 +22,7 @@ namespace Infragistics.Samples.CreationFilters
 		/// The first ".." cancels the executable's file name, so images load from three directories
 		/// above the executable's folder.
 		/// </summary>
-		private readonly string _imagePath = Application.ExecutablePath + @"\..\..\..\..\Images\";
+		private readonly string _imagePath = System.IO.Path.GetFullPath(Application.ExecutablePath + "/../../../../Images/");
 
 		bool IUIElementCreationFilter.BeforeCreateChildElements(UIElement parent)
 		{

@@ -25,8 +25,8 @@ namespace Infragistics.Samples.DrawFilters
 		{
 			if( drawParams.Element is NodeTextUIElement)
 			{
-				// Only node text is filtered, after its default drawing.
-				return DrawPhase.AfterDrawElement;
+				// Only node text is filtered, in place of its default text drawing.
+				return DrawPhase.BeforeDrawForeground;
 			}
 
 			return DrawPhase.None;
@@ -59,10 +59,8 @@ namespace Infragistics.Samples.DrawFilters
 						drawParams.Font ).Width;
 
 					cumulativeWidth += width;
-					// Each segment starts one space width short of the previous segment's measured
-					// width. For example, with a 40 px token and a 4 px space, the next segment
-					// starts 36 px further right.
-					cumulativeWidth -= spaceWidth;
+					// The separator the split dropped is put back as one space width.
+					cumulativeWidth += spaceWidth;
 
 					using( SolidBrush brush = new SolidBrush( i < colors.Length ? colors[ i ] :
 						colors[ colors.Length - 1 ] ) )

@@ -11,8 +11,9 @@ namespace Infragistics.Documents.Reports.Report
 {
 	/// <summary>
 	/// Lays a report out on PDF pages with PDFsharp: the content of each band flows down the pages as horizontal strips
-	/// (tree nodes indented, table rows, grid rows between which no cell spans), a kept-solid table stays on one page, a
-	/// repeating band header starts each page and content stops above the page number. Grid columns and rows take their
+	/// (tree nodes indented, table rows, grid rows between which no cell spans), a kept-solid table stays on one page, the
+	/// headers, footers and dividers of tables, grids, bands and segments frame their strips (see Frame) and content stops
+	/// above the page number. Grid columns and rows take their
 	/// fixed sizes, the others share what is left; text is written with its style and alignment, wrapped to its cell's
 	/// width and clipped to it.
 	/// </summary>
@@ -26,6 +27,21 @@ namespace Infragistics.Documents.Reports.Report
 			public bool NewPage;
 			/// <summary>A page of its own (drawn on a page of its size).</summary>
 			public PageArea OwnPage;
+			/// <summary>The tables, grids, bands and segments the strip is part of, the outermost first.</summary>
+			public List<Frame> Frames = new List<Frame>();
+			/// <summary>Only space (a margin or padding), left out where it doesn't fit at the foot of a page.</summary>
+			public bool Space;
+		}
+
+		/// <summary>
+		/// The header and footer of a table, grid, band or segment, written before its first strip and after its last; where
+		/// it goes on over a page break, the divider and the repeating footers end the page and the repeating headers start
+		/// the next. Inner: the divider goes above the repeating footer, else below it.
+		/// </summary>
+		private sealed class Frame
+		{
+			public List<Strip> Header = new List<Strip>(), HeaderAgain = new List<Strip>(), Footer = new List<Strip>(), FooterAgain = new List<Strip>(), Divider = new List<Strip>();
+			public bool Inner;
 		}
 
 		private const float DefaultFontSize = 8.25f;
@@ -91,7 +107,7 @@ namespace Infragistics.Documents.Reports.Report
 			if (section.PageNumbering != null)
 				bottom = Math.Min(bottom, pageHeight - margins.Bottom - 20 + section.PageNumbering.OffsetY);
 			float width = Math.Max(1, pageWidth - margins.Left - margins.Right);
-			List<Strip> header = new List<Strip>(), body = new List<Strip>();
+			List<Strip> body = new List<Strip>();
 			flowPageHeight = bottom - top;
 			foreach (ReportElement item in section.Items)
 			{
@@ -99,18 +115,21 @@ namespace Infragistics.Documents.Reports.Report
 				if (band != null)
 				{
 					float bandWidth = Math.Min(width, Fixed(band.Width, width));
-					AddStrips(band.HeaderElement.Items, left, bandWidth, band.HeaderElement.Repeat ? header : body, measure);
-					AddStrips(band.Items, left, bandWidth, body, measure);
-					AddStrips(band.FooterElement.Items, left, bandWidth, body, measure);
+					Frame frame = new Frame { Inner = ((Band.BandHeaderElement)band.Divider).Inner };
+					frame.Header = Boxed(band.HeaderElement, band.HeaderElement.Items, left, bandWidth, measure);
+					frame.Footer = Boxed(band.FooterElement, band.FooterElement.Items, left, bandWidth, measure);
+					frame.Divider = Boxed((Band.BandHeaderElement)band.Divider, ((Band.BandHeaderElement)band.Divider).Items, left, bandWidth, measure);
+					frame.HeaderAgain = band.HeaderElement.Repeat ? frame.Header : frame.HeaderAgain;
+					frame.FooterAgain = band.FooterElement.Repeat ? frame.Footer : frame.FooterAgain;
+					List<Strip> own = new List<Strip>();
+					AddStrips(band.Items, left, bandWidth, own, measure);
+					AddFramed(body, frame, own);
 				}
 				else
 					AddStrips(new ReportElement[] { item }, left, width, body, measure);
 			}
-			float headerHeight = 0;
-			foreach (Strip strip in header)
-				headerHeight += strip.Height;
 			XGraphics g = null;
-			float y = 0;
+			float y = 0, pageTop = 0;
 			int pageNumber = 0;
 			// A page ends with the decorations that lie in front of its content.
 			Action<XGraphics> endPage = page =>
@@ -118,8 +137,36 @@ namespace Infragistics.Documents.Reports.Report
 				DrawPageDecorations(page, section, pageNumber, pageWidth, pageHeight, measure, true);
 				page.Dispose();
 			};
-			foreach (Strip strip in body)
+			Func<PdfPage> addPage = () =>
 			{
+				PdfPage page = document.AddPage();
+				pages.Add(new KeyValuePair<PdfPage, Section.SectionElement>(page, section));
+				page.Width = XUnit.FromPoint(pageWidth);
+				page.Height = XUnit.FromPoint(pageHeight);
+				return page;
+			};
+			// A new page starts with its rear decorations.
+			Action startPage = () =>
+			{
+				g = XGraphics.FromPdfPage(addPage());
+				y = top;
+				pageNumber = currentPageNumber = document.PageCount;
+				DrawPageDecorations(g, section, pageNumber, pageWidth, pageHeight, measure, false);
+			};
+			Action<List<Strip>> draw = list =>
+			{
+				foreach (Strip each in Inline(list))
+				{
+					each.Draw(g, y);
+					y += each.Height;
+				}
+			};
+			// A page break (or one ahead): the next strip starts a new page.
+			bool broken = false;
+			List<Frame> none = new List<Frame>(), last = none;
+			for (int i = 0; i < body.Count; i++)
+			{
+				Strip strip = body[i];
 				if (strip.OwnPage != null)
 				{
 					if (g != null)
@@ -130,38 +177,141 @@ namespace Infragistics.Documents.Reports.Report
 					using (XGraphics pageGraphics = XGraphics.FromPdfPage(own))
 						DrawElement(pageGraphics, strip.OwnPage.Site, new XRect(0, 0, strip.OwnPage.Width, strip.OwnPage.Height), null, measure);
 					g = null;
+					last = none;
+					broken = false;
 					continue;
 				}
 				if (strip.NewPage)
 				{
-					if (g != null)
-						endPage(g);
-					g = null;
+					broken = true;
 					continue;
 				}
-				if (g == null || (y + strip.Height > bottom && y > top + headerHeight))
+				// The strip with the headers of what it starts and the footers of what it ends, leaving room for the
+				// dividers and repeating footers of what goes on after it.
+				int n = i + 1;
+				while (n < body.Count && body[n].NewPage)
+					n++;
+				List<Frame> next = n < body.Count ? body[n].Frames : none;
+				float height = strip.Height, need = height;
+				foreach (Frame frame in strip.Frames)
+				{
+					if (!last.Contains(frame))
+						need += Total(frame.Header);
+					need += next.Contains(frame) ? Total(frame.Divider) + Total(frame.FooterAgain) : Total(frame.Footer);
+				}
+				if (strip.Space && g != null && !broken && y + need > bottom && y + need - height <= bottom)
+				{
+					need -= height;
+					height = 0;
+				}
+				if (g == null || broken || (y + need > bottom && y > pageTop))
 				{
 					if (g != null)
-						endPage(g);
-					PdfPage page = document.AddPage();
-					pages.Add(new KeyValuePair<PdfPage, Section.SectionElement>(page, section));
-					page.Width = XUnit.FromPoint(pageWidth);
-					page.Height = XUnit.FromPoint(pageHeight);
-					g = XGraphics.FromPdfPage(page);
-					y = top;
-					pageNumber = currentPageNumber = document.PageCount;
-					DrawPageDecorations(g, section, pageNumber, pageWidth, pageHeight, measure, false);
-					foreach (Strip headerStrip in header)
 					{
-						headerStrip.Draw(g, y);
-						y += headerStrip.Height;
+						for (int k = last.Count - 1; k >= 0; k--)
+							if (strip.Frames.Contains(last[k]))
+							{
+								if (last[k].Inner)
+									draw(last[k].Divider);
+								draw(last[k].FooterAgain);
+								if (!last[k].Inner)
+									draw(last[k].Divider);
+							}
+						endPage(g);
 					}
+					startPage();
+					foreach (Frame frame in strip.Frames)
+						if (last.Contains(frame))
+							draw(frame.HeaderAgain);
+					pageTop = y;
+					broken = false;
 				}
+				foreach (Frame frame in strip.Frames)
+					if (!last.Contains(frame))
+						draw(frame.Header);
 				strip.Draw(g, y);
-				y += strip.Height;
+				y += height;
+				for (int k = strip.Frames.Count - 1; k >= 0; k--)
+					if (!next.Contains(strip.Frames[k]))
+						draw(strip.Frames[k].Footer);
+				last = strip.Frames;
+			}
+			// A page break at the end leaves an empty page after it (with its decorations: PDFsharp writes a broken stream for a page drawn on with nothing).
+			if (broken && g != null)
+			{
+				endPage(g);
+				g = null;
+				if (section.PageAreas.Count > 0 || section.PageBorders != null)
+					startPage();
+				else
+					addPage();
 			}
 			if (g != null)
 				endPage(g);
+		}
+
+		private static float Total(List<Strip> strips)
+		{
+			float height = 0;
+			foreach (Strip strip in strips)
+				height += strip.Height;
+			return height;
+		}
+
+		/// <summary>The strips with the headers of the frames they are in written before the first strip and the footers after the last (for what is written without breaking).</summary>
+		private static List<Strip> Inline(List<Strip> strips)
+		{
+			List<Strip> result = new List<Strip>();
+			for (int i = 0; i < strips.Count; i++)
+			{
+				List<Frame> before = i > 0 ? strips[i - 1].Frames : new List<Frame>(), after = i + 1 < strips.Count ? strips[i + 1].Frames : new List<Frame>();
+				foreach (Frame frame in strips[i].Frames)
+					if (!before.Contains(frame))
+						result.AddRange(Inline(frame.Header));
+				result.Add(new Strip { Height = strips[i].Height, Draw = strips[i].Draw, NewPage = strips[i].NewPage, OwnPage = strips[i].OwnPage });
+				for (int k = strips[i].Frames.Count - 1; k >= 0; k--)
+					if (!after.Contains(strips[i].Frames[k]))
+						result.AddRange(Inline(strips[i].Frames[k].Footer));
+			}
+			return result;
+		}
+
+		/// <summary>Puts the strips in the frame, around the frames they are in; a frame with no strips gets an empty one, so that its header and footer are written.</summary>
+		private static void AddFramed(List<Strip> strips, Frame frame, List<Strip> own)
+		{
+			if (own.Count == 0)
+				own.Add(new Strip { Draw = (g, y) => { } });
+			foreach (Strip strip in own)
+				strip.Frames.Insert(0, frame);
+			strips.AddRange(own);
+		}
+
+		/// <summary>A header, footer or divider of a band or segment: its content as one strip inside its paddings, on its background and in its borders, at least its fixed height (none where it is empty).</summary>
+		private static List<Strip> Boxed(ReportElement element, IEnumerable<ReportElement> items, float x, float width, XGraphics measure)
+		{
+			List<Strip> own = new List<Strip>();
+			AddStrips(items, x + element.Paddings.Left, Math.Max(1, width - element.Paddings.Left - element.Paddings.Right), own, measure);
+			own = Inline(own);
+			if (own.Count == 0)
+				return own;
+			float height = Math.Max(Fixed(element.Height) ?? 0, Total(own) + element.Paddings.Top + element.Paddings.Bottom);
+			return new List<Strip>
+			{
+				new Strip
+				{
+					Height = height,
+					Draw = (g, y) =>
+					{
+						DrawBox(g, element, new XRect(x, y, width, height));
+						float at = y + element.Paddings.Top;
+						foreach (Strip strip in own)
+						{
+							strip.Draw(g, at);
+							at += strip.Height;
+						}
+					}
+				}
+			};
 		}
 
 		/// <summary>A fixed width, a relative width as its percent of the space available, else all of it.</summary>
@@ -181,7 +331,7 @@ namespace Infragistics.Documents.Reports.Report
 		private static void AddSpace(List<Strip> strips, float height)
 		{
 			if (height > 0)
-				strips.Add(new Strip { Height = height, Draw = (g, y) => { } });
+				strips.Add(new Strip { Height = height, Space = true, Draw = (g, y) => { } });
 		}
 
 		/// <summary>Trees and tables are split into strips (nodes, rows); anything else is one strip.</summary>
@@ -191,8 +341,33 @@ namespace Infragistics.Documents.Reports.Report
 			{
 				Tree.TreeElement tree = item as Tree.TreeElement;
 				Table.TableElement table = item as Table.TableElement;
+				Segment.SegmentElement segment = item as Segment.SegmentElement;
 				if (item is Flow.FlowElement)
 					AddFlowStrips((Flow.FlowElement)item, x, width, strips, measure);
+				else if (segment != null)
+				{
+					// A segment's headers and footers frame its content.
+					Frame frame = new Frame();
+					foreach (Segment.SegmentElement header in segment.Headers)
+					{
+						List<Strip> boxed = Boxed(header, header.Content, x, width, measure);
+						frame.Header.AddRange(boxed);
+						if (header.Repeat)
+							frame.HeaderAgain.AddRange(boxed);
+					}
+					foreach (Segment.SegmentElement footer in segment.Footers)
+					{
+						List<Strip> boxed = Boxed(footer, footer.Content, x, width, measure);
+						frame.Footer.AddRange(boxed);
+						if (footer.Repeat)
+							frame.FooterAgain.AddRange(boxed);
+					}
+					List<Strip> own = new List<Strip>();
+					AddStrips(segment.Items, x, width, own, measure);
+					AddSpace(strips, item.Margins.Top);
+					AddFramed(strips, frame, own);
+					AddSpace(strips, item.Margins.Bottom);
+				}
 				else if (item is ContainerElement)
 				{
 					AddSpace(strips, item.Margins.Top);
@@ -264,6 +439,7 @@ namespace Infragistics.Documents.Reports.Report
 						List<Strip> own = new List<Strip>();
 						// The item's width is its share of the whole flow, placed after the items before it in the row.
 						AddStrips(new[] { item }, innerX + used, inner, own, measure);
+						own = Inline(own);
 						band.Add(new KeyValuePair<float, List<Strip>>(0, own));
 						height = Math.Max(height, total(own));
 						used += slot;
@@ -294,6 +470,7 @@ namespace Infragistics.Documents.Reports.Report
 						Paddings paddings = flow.Columns[c].Paddings;
 						laid[i, c] = new List<Strip>();
 						AddStrips(new[] { items[i] }, columnX[c] + paddings.Left, Math.Max(1, columnWidth[c] - paddings.Left - paddings.Right), laid[i, c], measure);
+						laid[i, c] = Inline(laid[i, c]);
 					}
 				// How many items from the first fill the columns at the height.
 				Func<int, float, int> fill = (first, limit) =>
@@ -414,6 +591,10 @@ namespace Infragistics.Documents.Reports.Report
 						DrawBackground(g, text, new XRect(textX, y, textWidth, lineHeight));
 						if (text.Heading != TextHeading.None && (object)value == (object)lines[0] && g.PdfPage != null)
 							g.PdfPage.Owner.Outlines.Add(text.Content.Replace("\n", " "), g.PdfPage);
+						// The text's targets are named places of the document, where its links inside it go.
+						if ((object)value == (object)lines[0] && g.PdfPage != null)
+							foreach (string name in text.TargetNames)
+								g.PdfPage.Owner.AddNamedDestination(name, currentPageNumber, PdfSharp.Pdf.Advanced.PdfNamedDestinationParameters.CreatePosition(textX, g.PdfPage.Height.Point - y));
 						Text.TextElement lineText = new Text.TextElement(value) { Style = text.Style, Alignment = text.RawAlignment, Links = text.Links, Runs = runs };
 						DrawText(g, lineText, new XRect(textX + text.Paddings.Left, y, inner, lineHeight), null);
 					}
@@ -671,52 +852,64 @@ namespace Infragistics.Documents.Reports.Report
 				AddSpace(strips, node.Paddings.Bottom);
 		}
 
-		/// <summary>A row of one cell holding only tables, grids or trees is split further; other rows are one strip each. A kept-solid table is one strip.</summary>
+		/// <summary>A row of one cell holding only tables, grids or trees is split further; other rows are one strip each. The header, footer and divider frame the rows. A kept-solid table is one strip.</summary>
 		private static void AddTableStrips(Table.TableElement table, float x, float width, List<Strip> strips, XGraphics measure)
 		{
 			float tableWidth = Math.Min(width, Fixed(table.Width, width));
-			List<Strip> own = table.KeepSolid ? new List<Strip>() : strips;
-			List<ReportElement> rows = new List<ReportElement>();
-			if (table.HeaderElement.Items.Count > 0)
-				rows.Add(table.HeaderElement);
-			rows.AddRange(table.Items);
-			if (table.FooterElement.Items.Count > 0)
-				rows.Add(table.FooterElement);
-			foreach (ReportElement row in rows)
+			Func<ReportElement, List<Strip>> rowStrips = row =>
 			{
+				List<Strip> own = new List<Strip>();
 				ReportElement onlyCell = row.Items.Count == 1 ? row.Items[0] : null;
 				if (onlyCell != null && onlyCell.Background == null && onlyCell.Borders == null && Fixed(row.Height) == null
 					&& onlyCell.Items.Count > 0 && onlyCell.Items.TrueForAll(i => i is Table.TableElement || i is Grid.GridElement || i is Tree.TreeElement))
 				{
 					AddStrips(onlyCell.Items, x, tableWidth, own, measure);
-					continue;
+					return own;
 				}
-				ReportElement tableRow = row;
-				float height = MeasureTableRow(tableRow, tableWidth, measure);
-				own.Add(new Strip { Height = height, Draw = (g, y) => DrawTableRow(g, tableRow, new XRect(x, y, tableWidth, height), measure) });
-			}
-			if (table.KeepSolid)
+				if (row.Items.Count == 0)
+					return own;
+				float height = MeasureTableRow(row, tableWidth, measure);
+				own.Add(new Strip { Height = height, Draw = (g, y) => DrawTableRow(g, row, new XRect(x, y, tableWidth, height), measure) });
+				return own;
+			};
+			QuickTable.QuickTableElement quick = table as QuickTable.QuickTableElement;
+			Frame frame = new Frame
 			{
-				float height = 0;
-				foreach (Strip strip in own)
-					height += strip.Height;
-				strips.Add(new Strip
-				{
-					Height = height,
-					Draw = (g, y) =>
-					{
-						DrawBox(g, table, new XRect(x, y, tableWidth, height));
-						foreach (Strip strip in own)
-						{
-							strip.Draw(g, y);
-							y += strip.Height;
-						}
-					}
-				});
+				Header = Inline(rowStrips(table.HeaderElement)),
+				Footer = Inline(rowStrips(table.FooterElement)),
+				Divider = Inline(rowStrips(quick != null ? (ReportElement)quick.Divider : (Table.TableHeaderElement)((Table.ITable)table).Divider)),
+				Inner = ((Table.TableHeaderElement)((Table.ITable)table).Divider).Inner
+			};
+			frame.HeaderAgain = table.HeaderElement.Repeat ? frame.Header : frame.HeaderAgain;
+			frame.FooterAgain = table.FooterElement.Repeat ? frame.Footer : frame.FooterAgain;
+			List<Strip> rows = new List<Strip>();
+			foreach (ReportElement row in table.Items)
+				rows.AddRange(rowStrips(row));
+			if (!table.KeepSolid)
+			{
+				AddFramed(strips, frame, rows);
+				return;
 			}
+			List<Strip> solid = new List<Strip>();
+			AddFramed(solid, frame, rows);
+			solid = Inline(solid);
+			float solidHeight = Total(solid);
+			strips.Add(new Strip
+			{
+				Height = solidHeight,
+				Draw = (g, y) =>
+				{
+					DrawBox(g, table, new XRect(x, y, tableWidth, solidHeight));
+					foreach (Strip strip in solid)
+					{
+						strip.Draw(g, y);
+						y += strip.Height;
+					}
+				}
+			});
 		}
 
-		/// <summary>A grid is one strip a band of rows, a band ending where no cell spans on into the next row.</summary>
+		/// <summary>A grid is one strip a band of rows, a band ending where no cell spans on into the next row; its header, footer and divider rows frame the others.</summary>
 		private static void AddGridStrips(Grid.GridElement grid, float x, float width, List<Strip> strips, XGraphics measure)
 		{
 			float[] columns, rows;
@@ -724,16 +917,10 @@ namespace Infragistics.Documents.Reports.Report
 			float gridWidth = 0, bandTop = 0;
 			foreach (float column in columns)
 				gridWidth += column;
-			AddSpace(strips, grid.Margins.Top);
-			for (int r = 0; r < rows.Length; )
+			Func<List<KeyValuePair<Grid.GridCellElement, XRect>>, float, float, Strip> bandStrip = (laid, offset, height) =>
 			{
-				float bandBottom = bandTop + rows[r++];
-				foreach (KeyValuePair<Grid.GridCellElement, XRect> cell in cells)
-					while (r < rows.Length && cell.Value.Y < bandBottom - 0.01 && cell.Value.Bottom > bandBottom + 0.01)
-						bandBottom += rows[r++];
-				float offset = bandTop, height = bandBottom - bandTop;
-				List<KeyValuePair<Grid.GridCellElement, XRect>> band = cells.FindAll(c => c.Value.Y >= offset - 0.01 && c.Value.Y < offset + height - 0.01);
-				strips.Add(new Strip
+				List<KeyValuePair<Grid.GridCellElement, XRect>> band = laid.FindAll(c => c.Value.Y >= offset - 0.01 && c.Value.Y < offset + height - 0.01);
+				return new Strip
 				{
 					Height = height,
 					Draw = (g, y) =>
@@ -746,9 +933,36 @@ namespace Infragistics.Documents.Reports.Report
 							DrawContent(g, cell.Key.Items, cellRect, cell.Key.Alignment, measure);
 						}
 					}
-				});
+				};
+			};
+			Grid.GridHeaderElement header = (Grid.GridHeaderElement)grid.Header, footer = (Grid.GridHeaderElement)grid.Footer, divider = (Grid.GridHeaderElement)grid.Divider;
+			Frame frame = new Frame { Inner = divider.Inner };
+			List<Strip> own = new List<Strip>();
+			for (int r = 0; r < rows.Length; )
+			{
+				int first = r;
+				float bandBottom = bandTop + rows[r++];
+				foreach (KeyValuePair<Grid.GridCellElement, XRect> cell in cells)
+					while (r < rows.Length && cell.Value.Y < bandBottom - 0.01 && cell.Value.Bottom > bandBottom + 0.01)
+						bandBottom += rows[r++];
+				Strip strip = bandStrip(cells, bandTop, bandBottom - bandTop);
+				if (first == 0 && r == 1 && header.Items.Count > 0)
+					frame.Header.Add(strip);
+				else if (first == rows.Length - 1 && footer.Items.Count > 0)
+					frame.Footer.Add(strip);
+				else
+					own.Add(strip);
 				bandTop = bandBottom;
 			}
+			if (divider.Items.Count > 0)
+			{
+				float[] dividerColumns, dividerRows;
+				frame.Divider.Add(bandStrip(LayoutGrid(grid, width, measure, out dividerColumns, out dividerRows, new List<ReportElement> { divider }), 0, dividerRows[0]));
+			}
+			frame.HeaderAgain = header.Repeat ? frame.Header : frame.HeaderAgain;
+			frame.FooterAgain = footer.Repeat ? frame.Footer : frame.FooterAgain;
+			AddSpace(strips, grid.Margins.Top);
+			AddFramed(strips, frame, own);
 			AddSpace(strips, grid.Margins.Bottom);
 		}
 
@@ -756,10 +970,21 @@ namespace Infragistics.Documents.Reports.Report
 		{
 			float[] widths = new float[row.Items.Count];
 			float used = 0;
-			int free = 0;
+			int free = 0, column = 0;
+			QuickTable.QuickTableElement quick = row.Parent as QuickTable.QuickTableElement;
 			for (int i = 0; i < widths.Length; i++)
 			{
 				FixedWidth fixedWidth = row.Items[i].Width as FixedWidth;
+				QuickTable.QuickCellElement quickCell = row.Items[i] as QuickTable.QuickCellElement;
+				// A quick table's cell spanning columns is as wide as they are.
+				if (quick != null && quickCell != null && quickCell.ColSpan > 1 && column + quickCell.ColSpan <= quick.Columns.Count)
+				{
+					float span = 0;
+					for (int k = column; k < column + quickCell.ColSpan; k++)
+						span += quick.Columns[k];
+					fixedWidth = new FixedWidth(span);
+				}
+				column += quickCell != null ? Math.Max(1, quickCell.ColSpan) : 1;
 				if (fixedWidth != null)
 					used += widths[i] = fixedWidth.Value;
 				else
@@ -845,7 +1070,7 @@ namespace Infragistics.Documents.Reports.Report
 			if (image != null && image.Image.Native != null)
 				return image.Image.Native.Height * 72f / 96f;
 			if (item is CanvasElement)
-				return 10;
+				return ((CanvasElement)item).Bottom + item.Paddings.Top + item.Paddings.Bottom;
 			if (item is SiteElement)
 			{
 				SiteElement site = (SiteElement)item;
@@ -867,7 +1092,7 @@ namespace Infragistics.Documents.Reports.Report
 		}
 
 		/// <summary>Places the cells of a grid: fixed column widths, the other columns share the rest; fixed row heights, the others as high as their cells.</summary>
-		private static List<KeyValuePair<Grid.GridCellElement, XRect>> LayoutGrid(Grid.GridElement grid, float width, XGraphics measure, out float[] columns, out float[] rows)
+		private static List<KeyValuePair<Grid.GridCellElement, XRect>> LayoutGrid(Grid.GridElement grid, float width, XGraphics measure, out float[] columns, out float[] rows, List<ReportElement> gridRows = null)
 		{
 			float gridWidth = Math.Min(width, Fixed(grid.Width, width));
 			int columnCount = Math.Max(1, grid.Columns.Count);
@@ -885,7 +1110,7 @@ namespace Infragistics.Documents.Reports.Report
 			for (int i = 0; i < columnCount; i++)
 				if (!(i < grid.Columns.Count && grid.Columns[i].Width is FixedWidth))
 					columns[i] = Math.Max(0, gridWidth - used) / free;
-			List<ReportElement> gridRows = grid.WrittenRows;
+			gridRows = gridRows ?? grid.WrittenRows;
 			int rowCount = gridRows.Count;
 			rows = new float[rowCount];
 			bool[,] taken = new bool[rowCount, columnCount];
@@ -1015,8 +1240,8 @@ namespace Infragistics.Documents.Reports.Report
 			}
 			else if (image != null && image.Image.Native != null)
 				DrawImage(g, image.Image.Native, rect, alignment, image.Image.Native.Width * 72.0 / 96, image.Image.Native.Height * 72.0 / 96);
-			else if (canvas != null && canvas.Bitmap != null)
-				DrawImage(g, canvas.Bitmap, rect, null, Fixed(canvas.Width, 10), Fixed(canvas.Height) ?? 10);
+			else if (canvas != null)
+				DrawCanvas(g, canvas, rect);
 			else if (item is SiteElement)
 			{
 				SiteElement site = (SiteElement)item;
@@ -1050,6 +1275,30 @@ namespace Infragistics.Documents.Reports.Report
 					}
 				}
 			}
+		}
+
+		/// <summary>A canvas's box (as wide as its width, else all of the rectangle), then inside its paddings what GDI+ drew on its bitmap, its shapes over it, and its links to pages of the document.</summary>
+		private static void DrawCanvas(XGraphics g, CanvasElement canvas, XRect rect)
+		{
+			XRect box = new XRect(rect.X, rect.Y, Math.Min(rect.Width, Fixed(canvas.Width, (float)rect.Width)), rect.Height);
+			DrawBox(g, canvas, box);
+			XRect inner = new XRect(box.X + canvas.Paddings.Left, box.Y + canvas.Paddings.Top, Math.Max(0, box.Width - canvas.Paddings.Left - canvas.Paddings.Right), Math.Max(0, box.Height - canvas.Paddings.Top - canvas.Paddings.Bottom));
+			XGraphicsState state = g.Save();
+			g.IntersectClip(box);
+			System.Drawing.Rectangle used = canvas.UsedPixels;
+			if (used.Width > 0 && used.Height > 0)
+				using (System.Drawing.Bitmap drawn = canvas.Bitmap.Clone(used, System.Drawing.Imaging.PixelFormat.Format32bppArgb))
+					DrawImage(g, drawn, new XRect(inner.X, inner.Y, used.Width * 72.0 / 96, used.Height * 72.0 / 96), null, used.Width * 72.0 / 96, used.Height * 72.0 / 96);
+			foreach (Shapes.Shape shape in canvas.ShapeList)
+				DrawShape(g, shape, inner);
+			g.Restore(state);
+			if (g.PdfPage == null)
+				return;
+			double pageHeight = g.PdfPage.Height.Point;
+			foreach (Tuple<int, System.Drawing.PointF, List<System.Drawing.RectangleF>> link in canvas.Links)
+				foreach (System.Drawing.RectangleF area in link.Item3)
+					g.PdfPage.AddDocumentLink(new PdfRectangle(new XPoint(inner.X + area.Left, pageHeight - inner.Y - area.Bottom), new XPoint(inner.X + area.Right, pageHeight - inner.Y - area.Top)),
+						link.Item1 + 1, new XPoint(link.Item2.X, pageHeight - link.Item2.Y));
 		}
 
 		private static void DrawImage(XGraphics g, System.Drawing.Image image, XRect rect, ContentAlignment alignment, double width, double height)
@@ -1230,15 +1479,19 @@ namespace Infragistics.Documents.Reports.Report
 						x += width;
 					}
 				}
-				// A linked text on the line becomes a link to its address (targets inside the document stay plain text).
+				// A linked text on the line becomes a link to its address, or to a target inside the document ("#" and its name, or a local link).
 				foreach (KeyValuePair<string, Hyperlink> link in text.Links)
 				{
-					int at = link.Key.Length > 0 && link.Value.Url != null && !link.Value.Local && !link.Value.Url.StartsWith("#") ? line.IndexOf(link.Key, StringComparison.Ordinal) : -1;
+					int at = link.Key.Length > 0 && link.Value.Url != null ? line.IndexOf(link.Key, StringComparison.Ordinal) : -1;
 					if (at < 0 || g.PdfPage == null)
 						continue;
 					double left = start + (at > 0 ? MeasurePieces(g, line.Substring(0, at), lineStart, text, font) : 0);
 					double pageHeight = g.PdfPage.Height.Point;
-					g.PdfPage.AddWebLink(new PdfRectangle(new XPoint(left, pageHeight - y - lineHeight), new XPoint(left + MeasurePieces(g, link.Key, lineStart + at, text, font), pageHeight - y)), link.Value.Url);
+					PdfRectangle area = new PdfRectangle(new XPoint(left, pageHeight - y - lineHeight), new XPoint(left + MeasurePieces(g, link.Key, lineStart + at, text, font), pageHeight - y));
+					if (link.Value.Local || link.Value.Url.StartsWith("#"))
+						g.PdfPage.AddDocumentLink(area, link.Value.Url.TrimStart('#'));
+					else
+						g.PdfPage.AddWebLink(area, link.Value.Url);
 				}
 				y += lineHeight;
 				lineStart += line.Length;

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): the ribbon customization dialog: a tab for the ribbon, one for the quick access toolbar, and OK/Cancel (the pages list the manager's tools only).
+// Stand-in for the vendor control library (not its code): the ribbon customization dialog: a tab for the ribbon, one for the quick access toolbar (each with its customization control), and OK/Cancel.
 using System.Drawing;
 using System.Windows.Forms;
 using Infragistics.Win.UltraWinTabControl;
@@ -16,8 +16,10 @@ namespace Infragistics.Win.SupportDialogs.RibbonCustomizationProvider
 			this.TabControl = new UltraTabControl { Dock = DockStyle.Fill };
 			UltraTab ribbonTab = this.TabControl.Tabs.Add("customizeRibbon", "Customize Ribbon");
 			UltraTab qatTab = this.TabControl.Tabs.Add("quickAccessToolbar", "Quick Access Toolbar");
-			ribbonTab.TabPage.Controls.Add(new RibbonCustomizationControl { ToolbarsManager = manager });
-			qatTab.TabPage.Controls.Add(new QATCustomizationControl { ToolbarsManager = manager });
+			this.ribbonControl = new RibbonCustomizationControl { ToolbarsManager = manager };
+			this.qatControl = new QATCustomizationControl { ToolbarsManager = manager };
+			ribbonTab.TabPage.Controls.Add(this.ribbonControl);
+			qatTab.TabPage.Controls.Add(this.qatControl);
 			this.TabControl.SelectedTab = customizationType == RibbonCustomizationType.QuickAccessToolbar ? qatTab : ribbonTab;
 
 			FlowLayoutPanel buttons = new FlowLayoutPanel { Dock = DockStyle.Bottom, FlowDirection = FlowDirection.RightToLeft, Height = 36 };
@@ -29,6 +31,19 @@ namespace Infragistics.Win.SupportDialogs.RibbonCustomizationProvider
 			this.CancelButton = cancel;
 			this.Controls.Add(this.TabControl);
 			this.Controls.Add(buttons);
+		}
+
+		private readonly RibbonCustomizationControl ribbonControl;
+		private readonly QATCustomizationControl qatControl;
+
+		/// <summary>Hands the provider's settings to the dialog's controls: what they may change of the stock items, whether they offer the application menu's commands.</summary>
+		internal void Configure(StockItemModificationOption options, bool showApplicationMenuCommands)
+		{
+			foreach (ToolsCustomizationControl control in new ToolsCustomizationControl[] { this.ribbonControl, this.qatControl })
+			{
+				control.StockItemModificationOptions = options;
+				control.ShowApplicationMenuCommands = showApplicationMenuCommands;
+			}
 		}
 
 		/// <summary>The dialog's tabs (the ribbon's and the quick access toolbar's).</summary>

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a number editor with a calculator drop-down (a plain combo box).
+// Stand-in for the vendor control library (not its code): a number editor with a calculator drop-down (a plain combo box whose arrow drops a calculator down).
 using System.ComponentModel;
 using System.Windows.Forms;
 using System;
@@ -108,6 +108,52 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 		public UltraCalculatorDropDown()
 		{
 			this.OwnButtons();
+		}
+
+		private UltraCalculator calculator;
+		private ToolStripDropDown calculatorDropDown;
+
+		/// <summary>Drops a calculator down under the control, starting from the number shown; its "=" (or Enter) puts the result in the control and closes it.</summary>
+		private void ShowCalculator()
+		{
+			if (this.calculatorDropDown == null)
+			{
+				this.calculator = new UltraCalculator { Size = new System.Drawing.Size(Math.Max(160, this.Width), 150) };
+				this.calculator.AfterButtonClicked += (sender, e) =>
+				{
+					if (e.Button.Key == "=")
+					{
+						this.Value = this.calculator.DisplayValue;
+						this.calculatorDropDown.Close();
+					}
+				};
+				this.calculatorDropDown = new ToolStripDropDown { Padding = Padding.Empty };
+				this.calculatorDropDown.Items.Add(new ToolStripControlHost(this.calculator) { AutoSize = false, Margin = Padding.Empty, Padding = Padding.Empty, Size = this.calculator.Size });
+			}
+			decimal shown;
+			this.calculator.Text = decimal.TryParse(this.Text, out shown) ? shown.ToString() : "0";
+			this.calculatorDropDown.Show(this, new System.Drawing.Point(0, this.Height));
+			this.calculator.Focus();
+		}
+
+		/// <summary>A press on the arrow (the combo's list stays empty, so it opens nothing of its own) drops the calculator down.</summary>
+		protected override void OnMouseDown(MouseEventArgs e)
+		{
+			base.OnMouseDown(e);
+			if (e.Button == MouseButtons.Left && e.X >= this.ClientSize.Width - SystemInformation.VerticalScrollBarWidth)
+				this.ShowCalculator();
+		}
+
+		/// <summary>F4 or Alt+Down drops the calculator down.</summary>
+		protected override void OnKeyDown(KeyEventArgs e)
+		{
+			if (e.KeyCode == Keys.F4 || (e.Alt && e.KeyCode == Keys.Down))
+			{
+				this.ShowCalculator();
+				e.Handled = true;
+				return;
+			}
+			base.OnKeyDown(e);
 		}
 	}
 }

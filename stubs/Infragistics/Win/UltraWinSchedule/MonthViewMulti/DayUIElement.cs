@@ -20,5 +20,11 @@ namespace Infragistics.Win.UltraWinSchedule.MonthViewMulti
 
 		/// <summary>Whether the day belongs to the month before or after the one it is shown in.</summary>
 		public bool IsTrailingDay { get; private set; }
+
+		/// <summary>A day's element also gives its date as a context.</summary>
+		internal override object GetOwnContext(System.Type type)
+		{
+			return base.GetOwnContext(type) ?? (type.IsInstanceOfType(this.Date) ? (object)this.Date : null);
+		}
 	}
 }

@@ -24,6 +24,12 @@ namespace Infragistics.Win.UltraWinSchedule.MonthViewMulti
 			UltraCalendarInfo info = view.CalendarInfo;
 			Size dims = view.MonthDimensions.Width > 0 && view.MonthDimensions.Height > 0 ? view.MonthDimensions : new Size(1, 1);
 			Rectangle area = this.Rect;
+			// Where the resize mode changes the month dimensions with the size, as many months show as fit at the minimum day size.
+			if (view.ResizeMode == ResizeMode.ChangeMonthDimensions || view.ResizeMode == ResizeMode.Dynamic)
+			{
+				Size month = view.GetControlSize(1, 1) - (view.Size - view.ClientSize);
+				dims = new Size(Math.Max(1, area.Width / Math.Max(1, month.Width)), Math.Max(1, area.Height / Math.Max(1, month.Height)));
+			}
 			int monthWidth = area.Width / dims.Width;
 			int monthHeight = area.Height / dims.Height;
 			System.DayOfWeek firstDay = view.FirstDayOfWeekResolved;

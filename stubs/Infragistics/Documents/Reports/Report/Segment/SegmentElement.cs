@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a part of a report with its own headers and footers; written headers, content, footers.
+// Stand-in for the vendor control library (not its code): a part of a report with its own headers and footers; written headers, content, footers (the PDF writer repeats the repeating ones over page breaks).
 namespace Infragistics.Documents.Reports.Report.Segment
 {
 	internal class SegmentElement : ContainerElement, ISegment, ISegmentHeader, ISegmentFooter
@@ -9,7 +9,8 @@ namespace Infragistics.Documents.Reports.Report.Segment
 		public ISegmentHeader AddHeader()
 		{
 			SegmentElement header = new SegmentElement();
-			this.Add(header);
+			this.Headers.Add(header);
+			header.Parent = this;
 			return header;
 		}
 
@@ -25,6 +26,8 @@ namespace Infragistics.Documents.Reports.Report.Segment
 		{
 			get
 			{
+				foreach (SegmentElement header in this.Headers)
+					yield return header;
 				foreach (ReportElement item in this.Items)
 					yield return item;
 				foreach (SegmentElement footer in this.Footers)
@@ -32,6 +35,7 @@ namespace Infragistics.Documents.Reports.Report.Segment
 			}
 		}
 
+		internal readonly System.Collections.Generic.List<SegmentElement> Headers = new System.Collections.Generic.List<SegmentElement>();
 		internal readonly System.Collections.Generic.List<SegmentElement> Footers = new System.Collections.Generic.List<SegmentElement>();
 	}
 }

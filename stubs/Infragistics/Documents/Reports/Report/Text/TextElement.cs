@@ -137,9 +137,14 @@ namespace Infragistics.Documents.Reports.Report.Text
 			this.AddPageNumber();
 		}
 
+		/// <summary>A place links inside the document go to ("#" and the name).</summary>
 		public void AddTarget(string name)
 		{
+			this.TargetNames.Add(name);
 		}
+
+		/// <summary>The names of the targets at the text.</summary>
+		internal readonly System.Collections.Generic.List<string> TargetNames = new System.Collections.Generic.List<string>();
 
 		public void AddTarget(string name, string text)
 		{

@@ -1,0 +1,93 @@
+// Stand-in for the vendor control library (not its code): sizing columns by dragging a header's right edge (the rest of the grid
+// is in UltraGrid.cs). Where the band's (else the layout's) AllowColSizing isn't None and the column's width isn't locked, the
+// mouse over a header's right edge shows the sizing cursor, and a left press there drags the edge: the column takes the width the
+// mouse gives it (within its MinWidth and MaxWidth, at least one pixel) while the other columns keep theirs; AfterColPosChanged
+// follows the drag.
+using System;
+using System.Collections.Generic;
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinGrid
+{
+	public partial class UltraGrid
+	{
+		private UltraGridColumn sizingColumn;
+		private int sizingStartX;
+		private int sizingStartWidth;
+
+		private void HookColumnSizing()
+		{
+			this.MouseMove += this.OnColumnSizingMouseMove;
+			this.MouseUp += this.OnColumnSizingMouseUp;
+		}
+
+		/// <summary>Whether the column may be sized by dragging its header's edge.</summary>
+		private bool AllowsColSizing(UltraGridColumn column)
+		{
+			AllowColSizing allow = column.Band != null && column.Band.Override.AllowColSizing != AllowColSizing.Default ? column.Band.Override.AllowColSizing : this.displayLayout.Override.AllowColSizing;
+			return allow != AllowColSizing.None && !column.LockedWidth;
+		}
+
+		/// <summary>The column whose header's right edge (three pixels either side) is at the point and may be sized (null: none).</summary>
+		private UltraGridColumn SizableColumnAt(Point point)
+		{
+			foreach (KeyValuePair<HeaderBase, Rectangle> bounds in this.GetHeaderBounds())
+			{
+				ColumnHeader header = bounds.Key as ColumnHeader;
+				if (header != null && point.Y >= bounds.Value.Top && point.Y < bounds.Value.Bottom && Math.Abs(point.X - bounds.Value.Right) <= 3
+					&& bounds.Value.Width > 0 && this.AllowsColSizing(header.Column))
+					return header.Column;
+			}
+			return null;
+		}
+
+		/// <summary>A left press on a sizable header edge starts sizing its column; true where it did.</summary>
+		private bool OnColumnSizingMouseDown(Point point)
+		{
+			UltraGridColumn column = this.SizableColumnAt(point);
+			if (column == null)
+				return false;
+			this.EndCellEdit(true);
+			this.sizingColumn = column;
+			this.sizingStartX = point.X;
+			this.sizingStartWidth = column.Width;
+			this.Capture = true;
+			this.Cursor = Cursors.SizeWE;
+			return true;
+		}
+
+		private void OnColumnSizingMouseMove(object sender, MouseEventArgs e)
+		{
+			if (this.sizingColumn != null)
+			{
+				int width = Math.Max(Math.Max(1, this.sizingColumn.MinWidth), this.sizingStartWidth + e.X - this.sizingStartX);
+				if (this.sizingColumn.MaxWidth > 0)
+					width = Math.Min(width, this.sizingColumn.MaxWidth);
+				if (width != this.sizingColumn.Width)
+				{
+					this.sizingColumn.Width = width;
+					this.Invalidate();
+				}
+				return;
+			}
+			if (e.Button != MouseButtons.None)
+				return;
+			if (this.SizableColumnAt(e.Location) != null)
+				this.Cursor = Cursors.SizeWE;
+			else if (this.Cursor == Cursors.SizeWE)
+				this.Cursor = Cursors.Default;
+		}
+
+		private void OnColumnSizingMouseUp(object sender, MouseEventArgs e)
+		{
+			if (this.sizingColumn == null)
+				return;
+			this.sizingColumn = null;
+			this.Capture = false;
+			this.Cursor = Cursors.Default;
+			if (this.AfterColPosChanged != null)
+				this.AfterColPosChanged(this, new AfterColPosChangedEventArgs());
+		}
+	}
+}
