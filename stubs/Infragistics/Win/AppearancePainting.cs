@@ -136,19 +136,26 @@ namespace Infragistics.Win
 					return;
 				}
 				int corner = name.StartsWith("Rounded1") ? 2 : name == "Rounded3" ? 6 : 8;
-				using (GraphicsPath path = new GraphicsPath())
+				using (GraphicsPath path = RoundedRectangle(edge, corner))
 				{
-					path.AddArc(edge.X, edge.Y, corner, corner, 180, 90);
-					path.AddArc(edge.Right - corner, edge.Y, corner, corner, 270, 90);
-					path.AddArc(edge.Right - corner, edge.Bottom - corner, corner, corner, 0, 90);
-					path.AddArc(edge.X, edge.Bottom - corner, corner, corner, 90, 90);
-					path.CloseFigure();
 					SmoothingMode smoothing = g.SmoothingMode;
 					g.SmoothingMode = SmoothingMode.AntiAlias;
 					g.DrawPath(pen, path);
 					g.SmoothingMode = smoothing;
 				}
 			}
+		}
+
+		/// <summary>The outline of the rectangle with its corners rounded (arcs of the given diameter).</summary>
+		internal static GraphicsPath RoundedRectangle(Rectangle edge, int corner)
+		{
+			GraphicsPath path = new GraphicsPath();
+			path.AddArc(edge.X, edge.Y, corner, corner, 180, 90);
+			path.AddArc(edge.Right - corner, edge.Y, corner, corner, 270, 90);
+			path.AddArc(edge.Right - corner, edge.Bottom - corner, corner, corner, 0, 90);
+			path.AddArc(edge.X, edge.Bottom - corner, corner, corner, 90, 90);
+			path.CloseFigure();
+			return path;
 		}
 
 		/// <summary>The width the border style takes on each side.</summary>

@@ -28,19 +28,27 @@ namespace Infragistics.Win.FormattedLinkLabel
 			set
 			{
 				this.value = value;
-				string markup = value == null ? string.Empty : value.ToString();
-				this.Text = WebUtility.HtmlDecode(Regex.Replace(Regex.Replace(markup, @"<br\s*/?>", Environment.NewLine, RegexOptions.IgnoreCase), "<[^>]*>", string.Empty));
+				this.Text = PlainText(value == null ? string.Empty : value.ToString());
 			}
+		}
+
+		/// <summary>The markup's text without its tags (a line break for each &lt;br/&gt;).</summary>
+		internal static string PlainText(string markup)
+		{
+			return WebUtility.HtmlDecode(Regex.Replace(Regex.Replace(markup ?? string.Empty, @"<br\s*/?>", Environment.NewLine, RegexOptions.IgnoreCase), "<[^>]*>", string.Empty));
+		}
+
+		/// <summary>The target of the markup's link (&lt;a href="..."&gt;), or null.</summary>
+		internal static string LinkTarget(string markup)
+		{
+			Match link = Regex.Match(markup ?? string.Empty, "<a\\s[^>]*href\\s*=\\s*[\"']([^\"']*)[\"']", RegexOptions.IgnoreCase);
+			return link.Success ? WebUtility.HtmlDecode(link.Groups[1].Value) : null;
 		}
 
 		/// <summary>The target of the value's link (&lt;a href="..."&gt;), or null.</summary>
 		private string LinkRef
 		{
-			get
-			{
-				Match link = Regex.Match(this.value == null ? string.Empty : this.value.ToString(), "<a\\s[^>]*href\\s*=\\s*[\"']([^\"']*)[\"']", RegexOptions.IgnoreCase);
-				return link.Success ? WebUtility.HtmlDecode(link.Groups[1].Value) : null;
-			}
+			get { return LinkTarget(this.value == null ? string.Empty : this.value.ToString()); }
 		}
 
 		/// <summary>The label's padding is a horizontal and vertical extent.</summary>

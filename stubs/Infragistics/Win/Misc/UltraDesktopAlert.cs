@@ -4,8 +4,6 @@ using System.Collections.Generic;
 using System.ComponentModel;
 using System.Diagnostics;
 using System.Drawing;
-using System.Net;
-using System.Text.RegularExpressions;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.Misc
@@ -209,10 +207,9 @@ namespace Infragistics.Win.Misc
 		{
 			Label label = new Label { Text = PlainText(markup), Location = bounds.Location, Cursor = Cursors.Hand, UseMnemonic = false };
 			label.Size = new Size(bounds.Width, TextRenderer.MeasureText(label.Text, window.Font, new Size(bounds.Width, 0), TextFormatFlags.WordBreak).Height);
-			Match link = Regex.Match(markup ?? string.Empty, "<a\\s[^>]*href\\s*=\\s*[\"']([^\"']*)[\"']", RegexOptions.IgnoreCase);
-			if (link.Success)
+			string target = Infragistics.Win.FormattedLinkLabel.UltraFormattedLinkLabel.LinkTarget(markup);
+			if (target != null)
 				label.ForeColor = Color.Blue;
-			string target = link.Success ? WebUtility.HtmlDecode(link.Groups[1].Value) : null;
 			label.Click += (s, e) => this.OnDesktopAlertLinkClicked(new DesktopAlertLinkClickedEventArgs(info(), type) { LinkClickedArgs = new Infragistics.Win.FormattedLinkLabel.LinkClickedEventArgs(target) });
 			window.Controls.Add(label);
 			return label;
@@ -220,7 +217,7 @@ namespace Infragistics.Win.Misc
 
 		private static string PlainText(string markup)
 		{
-			return WebUtility.HtmlDecode(Regex.Replace(Regex.Replace(markup ?? string.Empty, @"<br\s*/?>", Environment.NewLine, RegexOptions.IgnoreCase), "<[^>]*>", string.Empty)).Trim();
+			return Infragistics.Win.FormattedLinkLabel.UltraFormattedLinkLabel.PlainText(markup).Trim();
 		}
 
 		private Point WindowLocation(UltraDesktopAlertShowWindowInfo showWindowInfo, Size size)

@@ -10,8 +10,8 @@ namespace Infragistics.Win.UltraWinCarousel
 
 		public CarouselPath()
 		{
-			this.opacityStops.Changed += (sender, e) => this.OnChanged();
-			this.scalingStops.Changed += (sender, e) => this.OnChanged();
+			this.opacityStops.CollectionChanged += (sender, e) => this.OnChanged();
+			this.scalingStops.CollectionChanged += (sender, e) => this.OnChanged();
 		}
 
 		/// <summary>A named path through the points (types as in a GraphicsPath).</summary>

@@ -3,7 +3,7 @@ using System.Collections.ObjectModel;
 
 namespace Infragistics.Win.UltraWinCarousel
 {
-	public class PathOpacityStopsCollection : Collection<PathOpacityStop>
+	public class PathOpacityStopsCollection : ObservableCollection<PathOpacityStop>
 	{
 		/// <summary>Adds a stop at the percentage (0..1) along the path.</summary>
 		public PathOpacityStop Add(float percentage, float opacity)
@@ -11,39 +11,6 @@ namespace Infragistics.Win.UltraWinCarousel
 			PathOpacityStop stop = new PathOpacityStop { Percentage = percentage, Opacity = opacity };
 			this.Add(stop);
 			return stop;
-		}
-
-		/// <summary>Raised after a stop is added, removed or replaced (the path passes it on to its carousel).</summary>
-		internal event System.EventHandler Changed;
-
-		private void OnChanged()
-		{
-			if (this.Changed != null)
-				this.Changed(this, System.EventArgs.Empty);
-		}
-
-		protected override void InsertItem(int index, PathOpacityStop item)
-		{
-			base.InsertItem(index, item);
-			this.OnChanged();
-		}
-
-		protected override void SetItem(int index, PathOpacityStop item)
-		{
-			base.SetItem(index, item);
-			this.OnChanged();
-		}
-
-		protected override void RemoveItem(int index)
-		{
-			base.RemoveItem(index);
-			this.OnChanged();
-		}
-
-		protected override void ClearItems()
-		{
-			base.ClearItems();
-			this.OnChanged();
 		}
 	}
 }

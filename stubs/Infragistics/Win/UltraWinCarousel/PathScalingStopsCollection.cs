@@ -3,7 +3,7 @@ using System.Collections.ObjectModel;
 
 namespace Infragistics.Win.UltraWinCarousel
 {
-	public class PathScalingStopsCollection : Collection<PathScalingStop>
+	public class PathScalingStopsCollection : ObservableCollection<PathScalingStop>
 	{
 		/// <summary>Adds a stop at the percentage (0..1) along the path.</summary>
 		public PathScalingStop Add(float percentage, float scaling)
@@ -11,39 +11,6 @@ namespace Infragistics.Win.UltraWinCarousel
 			PathScalingStop stop = new PathScalingStop { Percentage = percentage, Scaling = scaling };
 			this.Add(stop);
 			return stop;
-		}
-
-		/// <summary>Raised after a stop is added, removed or replaced (the path passes it on to its carousel).</summary>
-		internal event System.EventHandler Changed;
-
-		private void OnChanged()
-		{
-			if (this.Changed != null)
-				this.Changed(this, System.EventArgs.Empty);
-		}
-
-		protected override void InsertItem(int index, PathScalingStop item)
-		{
-			base.InsertItem(index, item);
-			this.OnChanged();
-		}
-
-		protected override void SetItem(int index, PathScalingStop item)
-		{
-			base.SetItem(index, item);
-			this.OnChanged();
-		}
-
-		protected override void RemoveItem(int index)
-		{
-			base.RemoveItem(index);
-			this.OnChanged();
-		}
-
-		protected override void ClearItems()
-		{
-			base.ClearItems();
-			this.OnChanged();
 		}
 	}
 }

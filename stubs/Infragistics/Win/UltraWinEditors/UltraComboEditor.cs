@@ -350,10 +350,7 @@ namespace Infragistics.Win.UltraWinEditors
 			get { return base.Text; }
 			set
 			{
-				int index = -1;
-				for (int i = 0; i < this.items.Count && index < 0; i++)
-					if (string.Equals(this.items[i].DisplayText, value, StringComparison.CurrentCultureIgnoreCase))
-						index = i;
+				int index = this.IndexOfText(value);
 				if (index >= 0 && this.CheckedListSettings.CheckBoxStyle == CheckStyle.CheckBox)
 				{
 					BindableValueList list = this.ValueList;
@@ -366,6 +363,15 @@ namespace Infragistics.Win.UltraWinEditors
 				else
 					base.Text = value;
 			}
+		}
+
+		/// <summary>The index of the first item showing the text (case ignored), or -1.</summary>
+		private int IndexOfText(string text)
+		{
+			for (int i = 0; i < this.items.Count; i++)
+				if (string.Equals(this.items[i].DisplayText, text, StringComparison.CurrentCultureIgnoreCase))
+					return i;
+			return -1;
 		}
 
 		/// <summary>The list's elements become the items (data value the element, or its ValueMember field; display text its text, or its DisplayMember field).</summary>
@@ -441,10 +447,7 @@ namespace Infragistics.Win.UltraWinEditors
 			base.OnTextChanged(e);
 			if (this.syncing || this.ShowsCheckBoxes || base.Text == this.shownText)
 				return;
-			int index = -1;
-			for (int i = 0; i < this.items.Count && index < 0; i++)
-				if (string.Equals(this.items[i].DisplayText, base.Text, StringComparison.CurrentCultureIgnoreCase))
-					index = i;
+			int index = this.IndexOfText(base.Text);
 			bool selectionChanged = index != this.selectedIndex;
 			this.selectedIndex = index;
 			if (index >= 0)

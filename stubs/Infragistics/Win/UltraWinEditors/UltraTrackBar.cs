@@ -36,30 +36,14 @@ namespace Infragistics.Win.UltraWinEditors
 
         public UltraTrackBar()
         {
-            this.TickmarkSettingsMajor.Changed += this.ShowTickmarks;
-            this.TickmarkSettingsMinor.Changed += this.ShowTickmarks;
+            // The control draws the tick marks from these settings (UltraTrackBar.Drawing.cs).
+            this.TickmarkSettingsMajor.Changed += this.Invalidate;
+            this.TickmarkSettingsMinor.Changed += this.Invalidate;
             // The size is the designer's (the WinForms track bar would make a horizontal one 45 high).
             this.AutoSize = false;
             this.SetStyle(ControlStyles.OptimizedDoubleBuffer | ControlStyles.ResizeRedraw, true);
             // The WinForms track bar repaints only its own thumb's place on a new value.
             this.ValueChanged += (sender, e) => this.Invalidate();
-        }
-
-        /// <summary>
-        /// The WinForms tick style and frequency follow the tick mark settings (none when both kinds are
-        /// hidden, else the smallest frequency set among the shown kinds), which repaints the changed marks.
-        /// </summary>
-        private void ShowTickmarks()
-        {
-            TrackBarTickmarkSettings[] shown = System.Array.FindAll(new[] { this.TickmarkSettingsMajor, this.TickmarkSettingsMinor },
-                s => s.Visible != DefaultableBoolean.False);
-            this.TickStyle = shown.Length == 0 ? TickStyle.None : TickStyle.BottomRight;
-            double frequency = 0;
-            foreach (TrackBarTickmarkSettings s in shown)
-                if (s.Frequency > 0 && (frequency == 0 || s.Frequency < frequency))
-                    frequency = s.Frequency;
-            if (frequency > 0)
-                this.TickFrequency = (int)System.Math.Max(1, System.Math.Round(frequency));
         }
         public TrackBarMidpointSettings MidpointSettings { get; } = new TrackBarMidpointSettings();
 

@@ -54,15 +54,14 @@ namespace Infragistics.Win.UltraWinGrid
 			return color;
 		}
 
-		/// <summary>The back colour of the cell's appearance, else its data error colour, else its column's cell appearance, else its row's (Empty: none).</summary>
-		private Color CellBackColor(UltraGridCell cell)
+		/// <summary>The back colour of the cell's appearance, else its data error colour, else its value-based appearance, else its column's cell appearance, else its row's (Empty: none).</summary>
+		private Color CellBackColor(UltraGridCell cell, Appearance valueAppearance)
 		{
 			if (cell.HasAppearance && !cell.Appearance.BackColor.IsEmpty)
 				return cell.Appearance.BackColor;
 			Color errorBack = this.DataErrorColor(cell, true);
 			if (!errorBack.IsEmpty)
 				return errorBack;
-			Appearance valueAppearance = ValueBasedAppearance(cell);
 			if (valueAppearance != null && !valueAppearance.BackColor.IsEmpty)
 				return valueAppearance.BackColor;
 			if (cell.Column.HasCellAppearance && !cell.Column.CellAppearance.BackColor.IsEmpty)

@@ -29,18 +29,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The value compared to the limit taken as the value's type (null where there is no limit or it can't be compared).</summary>
 		private static int? CompareToLimit(object value, object limit)
 		{
-			if (limit == null || limit is DBNull)
-				return null;
-			try
-			{
-				return ((IComparable)value).CompareTo(Convert.ChangeType(limit, value.GetType(), CultureInfo.CurrentCulture));
-			}
-			catch (Exception exception)
-			{
-				if (exception is InvalidCastException || exception is FormatException || exception is OverflowException || exception is ArgumentException)
-					return null;
-				throw;
-			}
+			return OperatorCondition.Compare(value, limit, value.GetType());
 		}
 	}
 }

@@ -1342,11 +1342,11 @@ namespace Infragistics.Win.UltraWinGrid
 					if (!row.Expanded)
 						e.Graphics.DrawLine(SystemPens.ControlText, box.Left + 4, box.Top + 2, box.Left + 4, box.Bottom - 2);
 				}
+				// Headers of several lines are that much higher, their captions wrapped.
+				int headerLines = captionRows != null ? HeaderLineCount(lines, i) : 1;
 				foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(band, y))
 				{
 					Rectangle cellBounds = bounds.Value;
-					// Headers of several lines are that much higher, their captions wrapped.
-					int headerLines = captionRows != null ? HeaderLineCount(lines, i) : 1;
 					if (headerLines > 1)
 						cellBounds.Height = headerLines * this.LineHeight;
 					Rectangle textBounds = Rectangle.Inflate(cellBounds, -3, 0);
@@ -1355,12 +1355,16 @@ namespace Infragistics.Win.UltraWinGrid
 						bool headerSelected = this.selected.Columns.Contains(bounds.Key.Header);
 						// A header's own appearance sets its colours, else the band's or the layout's header appearance.
 						Func<Func<Appearance, Color>, Color> headerColor = part => new[] { bounds.Key.Header.Appearance, band.Override.HeaderAppearance, this.displayLayout.Override.HeaderAppearance }.Select(a => a == null ? Color.Empty : part(a)).FirstOrDefault(c => !c.IsEmpty);
-						Color headerBack = headerSelected ? SystemColors.Highlight : headerColor(a => a.BackColor).IsEmpty ? SystemColors.Control : headerColor(a => a.BackColor);
+						Color headerBack = headerSelected ? SystemColors.Highlight : headerColor(a => a.BackColor);
+						if (headerBack.IsEmpty)
+							headerBack = SystemColors.Control;
 						// A header appearance that takes its alpha level lets a background picture show through its back colour.
 						Color headerAlphaBack = headerSelected ? Color.Empty : this.AlphaLevelBackColor(band, o => o.HeaderAppearance, headerBack);
 						if (!headerAlphaBack.IsEmpty)
 							headerBack = Color.FromArgb(headerAlphaBack.A, headerBack);
-						Color headerFore = headerSelected ? SystemColors.HighlightText : headerColor(a => a.ForeColor).IsEmpty ? SystemColors.ControlText : headerColor(a => a.ForeColor);
+						Color headerFore = headerSelected ? SystemColors.HighlightText : headerColor(a => a.ForeColor);
+						if (headerFore.IsEmpty)
+							headerFore = SystemColors.ControlText;
 						using (Brush back = new SolidBrush(headerBack))
 							e.Graphics.FillRectangle(back, cellBounds);
 						e.Graphics.DrawRectangle(SystemPens.ControlDark, cellBounds.X, cellBounds.Y, cellBounds.Width - 1, cellBounds.Height - 1);
@@ -1393,7 +1397,9 @@ namespace Infragistics.Win.UltraWinGrid
 						continue;
 					}
 					bool highlighted = rowActive || this.selected.Cells.Contains(cell);
-					Color cellBack = highlighted ? Color.Empty : this.CellBackColor(cell);
+					// The column's value-based appearance for the cell's back and text colours (a highlighted cell takes neither).
+					Appearance valueAppearance = highlighted ? null : ValueBasedAppearance(cell);
+					Color cellBack = highlighted ? Color.Empty : this.CellBackColor(cell, valueAppearance);
 					if (!cellBack.IsEmpty)
 						using (Brush back = new SolidBrush(cellBack))
 							e.Graphics.FillRectangle(back, cellBounds);
@@ -1448,7 +1454,6 @@ namespace Infragistics.Win.UltraWinGrid
 						continue;
 					}
 					// The text in the fore colour of the cell's, else its value-based, else the column's cell appearance, else the row's (grey on the add row and rows a filter leaves out).
-					Appearance valueAppearance = ValueBasedAppearance(cell);
 					Color fore = cell.HasAppearance && !cell.Appearance.ForeColor.IsEmpty ? cell.Appearance.ForeColor
 						: valueAppearance != null && !valueAppearance.ForeColor.IsEmpty ? valueAppearance.ForeColor
 						: bounds.Key.HasCellAppearance && !bounds.Key.CellAppearance.ForeColor.IsEmpty ? bounds.Key.CellAppearance.ForeColor : this.RowColor(row, false);
@@ -2134,6 +2139,7 @@ namespace Infragistics.Win.UltraWinGrid
 				ComboBox combo = control as ComboBox;
 				object newValue = null;
 				bool converted = true;
+				ValueListItem typedItem;
 				bool hosted = this.EndEditorEdit(control, ref commit, ref newValue);
 				if (hosted)
 					converted = true;
@@ -2144,8 +2150,8 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 				else if (commit && IsFilterRow(cell.Row))
 					newValue = control.Text;
-				else if (commit && combo != null && combo.Items.OfType<ValueListItem>().Any(i => string.Equals(i.DisplayText, combo.Text, StringComparison.CurrentCultureIgnoreCase)))
-					newValue = combo.Items.OfType<ValueListItem>().First(i => string.Equals(i.DisplayText, combo.Text, StringComparison.CurrentCultureIgnoreCase)).DataValue;
+				else if (commit && combo != null && (typedItem = combo.Items.OfType<ValueListItem>().FirstOrDefault(i => string.Equals(i.DisplayText, combo.Text, StringComparison.CurrentCultureIgnoreCase))) != null)
+					newValue = typedItem.DataValue;
 				else if (commit)
 					converted = this.TryConvert(cell.Column, control.Text, out newValue);
 				this.editControl = null;

@@ -205,8 +205,8 @@ namespace Infragistics.Win.UltraWinGrid
 			set
 			{
 				this.valueBasedAppearance = value;
-				if (this.Band != null && this.Band.Layout != null && this.Band.Layout.Grid != null)
-					this.Band.Layout.Grid.Invalidate();
+				if (this.Band != null)
+					this.Band.InvalidateGrid();
 			}
 		}
 		private IValueAppearance valueBasedAppearance;

@@ -205,40 +205,24 @@ namespace Infragistics.Win.UltraWinLiveTileView
 		/// <summary>The size of a tile of the size at the current resolution scale (small tiles, spaced, make up the others).</summary>
 		internal Size GetTileSize(TileSize size)
 		{
+			// The collapsed overview takes the collapsed metrics' sizes.
 			ResolutionDependentMetrics metrics = this.Metrics[this.ResolutionScale];
-			if (!this.expanded)
-			{
-				// The collapsed overview: the collapsed metrics' small squares make up the other sizes.
-				switch (size)
-				{
-					case TileSize.Small:
-					case TileSize.OneByOne:
-						return new Size(this.Metrics.TileSizeSmallCollapsed, this.Metrics.TileSizeSmallCollapsed);
-					case TileSize.Wide:
-					case TileSize.FourByTwo:
-						return this.Metrics.TileSizeWideCollapsed;
-					case TileSize.Large:
-						return this.Metrics.TileSizeLargeCollapsed;
-					case TileSize.FourByOne:
-						return new Size(this.Metrics.TileSizeWideCollapsed.Width, this.Metrics.TileSizeSmallCollapsed);
-					default:
-						return this.Metrics.TileSizeMediumCollapsed;
-				}
-			}
+			int small = this.expanded ? metrics.TileSizeSmall : this.Metrics.TileSizeSmallCollapsed;
+			Size wide = this.expanded ? metrics.TileSizeWide : this.Metrics.TileSizeWideCollapsed;
 			switch (size)
 			{
 				case TileSize.Small:
 				case TileSize.OneByOne:
-					return new Size(metrics.TileSizeSmall, metrics.TileSizeSmall);
+					return new Size(small, small);
 				case TileSize.Wide:
 				case TileSize.FourByTwo:
-					return metrics.TileSizeWide;
+					return wide;
 				case TileSize.Large:
-					return metrics.TileSizeLarge;
+					return this.expanded ? metrics.TileSizeLarge : this.Metrics.TileSizeLargeCollapsed;
 				case TileSize.FourByOne:
-					return new Size(metrics.TileSizeWide.Width, metrics.TileSizeSmall);
+					return new Size(wide.Width, small);
 				default:
-					return metrics.TileSizeMedium;
+					return this.expanded ? metrics.TileSizeMedium : this.Metrics.TileSizeMediumCollapsed;
 			}
 		}
 
@@ -300,13 +284,12 @@ namespace Infragistics.Win.UltraWinLiveTileView
 		}
 
 		/// <summary>The texts a tile shows: a static tile's text, else the text elements or template texts of a live tile's content; the key when there are none.</summary>
-		private static List<string> GetTileTexts(TileBase tile)
+		private static List<string> GetTileTexts(TileBase tile, LiveTileContentBase content)
 		{
 			List<string> texts = new List<string>();
 			StaticTile staticTile = tile as StaticTile;
 			if (staticTile != null && !string.IsNullOrEmpty(staticTile.DefaultView.Text))
 				texts.Add(staticTile.DefaultView.Text);
-			LiveTileContentBase content = GetTileContent(tile);
 			if (content != null)
 			{
 				foreach (LiveTileContentElementBase element in content.Elements)
@@ -438,7 +421,7 @@ namespace Infragistics.Win.UltraWinLiveTileView
 						}
 						continue;
 					}
-					List<string> texts = GetTileTexts(tile);
+					List<string> texts = GetTileTexts(tile, content);
 					Rectangle textBounds = Rectangle.Inflate(bounds, -TilePadding / 2, -TilePadding / 2);
 					// A tile's only text wraps over the tile.
 					Rectangle titleBounds = new Rectangle(textBounds.X, textBounds.Y, textBounds.Width, texts.Count == 1 ? textBounds.Height : this.Font.Height + 2);

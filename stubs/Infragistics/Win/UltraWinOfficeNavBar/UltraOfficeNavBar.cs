@@ -140,8 +140,9 @@ namespace Infragistics.Win.UltraWinOfficeNavBar
 			bool horizontal = this.OrientationResolved == NavBarOrientation.Horizontal;
 			Size client = this.ClientSize;
 			int extent = 90;
-			int offset = this.ShowsOverflow && this.OverflowLocation == OverflowLocation.Near ? OverflowExtent : 0;
-			int length = (horizontal ? client.Width : client.Height) - (this.ShowsOverflow ? OverflowExtent : 0);
+			bool overflow = this.ShowsOverflow;
+			int offset = overflow && this.OverflowLocation == OverflowLocation.Near ? OverflowExtent : 0;
+			int length = (horizontal ? client.Width : client.Height) - (overflow ? OverflowExtent : 0);
 			int start = this.ItemAlignment == Alignment.Center ? (length - extent * count) / 2
 				: this.ItemAlignment == Alignment.Far ? length - extent * count : 0;
 			start = offset + Math.Max(0, start) + index * extent;

@@ -133,21 +133,26 @@ namespace Infragistics.Win.UltraWinSchedule
 					this.allDayScrollBar.Visible = scrolls && bar;
 				if (!(scrolls && bar))
 					return;
-				System.Drawing.Rectangle bounds = new System.Drawing.Rectangle(this.ClientSize.Width - ScrollWidth, HeaderHeight, ScrollWidth, this.AllDayAreaHeight);
-				if (this.allDayScrollBar.Bounds != bounds)
-					this.allDayScrollBar.Bounds = bounds;
-				int scroll = this.allDayScroll;
-				if (this.allDayScrollBar.Maximum != lines - 1)
-					this.allDayScrollBar.Maximum = lines - 1;
-				if (this.allDayScrollBar.LargeChange != System.Math.Min(shown, lines))
-					this.allDayScrollBar.LargeChange = System.Math.Min(shown, lines);
-				if (this.allDayScrollBar.Value != System.Math.Min(scroll, lines - 1))
-					this.allDayScrollBar.Value = System.Math.Min(scroll, lines - 1);
+				SetScrollBar(this.allDayScrollBar, new System.Drawing.Rectangle(this.ClientSize.Width - ScrollWidth, HeaderHeight, ScrollWidth, this.AllDayAreaHeight),
+					lines - 1, System.Math.Min(shown, lines), System.Math.Min(this.allDayScroll, lines - 1));
 			}
 			finally
 			{
 				this.arrangingAllDayScrollBar = false;
 			}
+		}
+
+		/// <summary>Sets the bar's bounds, range and value, each only where it differs (the bars are arranged while the view paints).</summary>
+		private static void SetScrollBar(System.Windows.Forms.VScrollBar bar, System.Drawing.Rectangle bounds, int maximum, int page, int value)
+		{
+			if (bar.Bounds != bounds)
+				bar.Bounds = bounds;
+			if (bar.Maximum != maximum)
+				bar.Maximum = maximum;
+			if (bar.LargeChange != page)
+				bar.LargeChange = page;
+			if (bar.Value != value)
+				bar.Value = value;
 		}
 
 		private bool arrangingAllDayScrollBar;
@@ -430,16 +435,9 @@ namespace Infragistics.Win.UltraWinSchedule
 				if (!needed)
 					return;
 				int width = Infragistics.Win.Touch.UltraTouchProvider.Scale(this, System.Windows.Forms.SystemInformation.VerticalScrollBarWidth);
-				System.Drawing.Rectangle bounds = new System.Drawing.Rectangle(this.ClientSize.Width - width, this.SlotsTop, width, System.Math.Max(0, this.ClientSize.Height - this.SlotsTop));
-				if (this.slotScrollBar.Bounds != bounds)
-					this.slotScrollBar.Bounds = bounds;
-				int maximum = this.TimeSlots.Count - 1, page = this.ShownSlots;
-				if (this.slotScrollBar.Maximum != maximum)
-					this.slotScrollBar.Maximum = maximum;
-				if (this.slotScrollBar.LargeChange != page)
-					this.slotScrollBar.LargeChange = page;
-				if (this.slotScrollBar.Value != System.Math.Min(this.TopSlotIndex, maximum))
-					this.slotScrollBar.Value = System.Math.Min(this.TopSlotIndex, maximum);
+				int maximum = this.TimeSlots.Count - 1;
+				SetScrollBar(this.slotScrollBar, new System.Drawing.Rectangle(this.ClientSize.Width - width, this.SlotsTop, width, System.Math.Max(0, this.ClientSize.Height - this.SlotsTop)),
+					maximum, this.ShownSlots, System.Math.Min(this.TopSlotIndex, maximum));
 			}
 			finally
 			{
@@ -676,9 +674,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>Whether the time is in the owner's working hours: per the owner's settings for its date, else for a recurrence
 		/// falling on it, else for its day of the week (its working hours, else its work day's start to end). Settings with
 		/// IsWorkDay False make the day free; where no settings say whether it is a work day, the calendar's day of the week does.</summary>
-		private bool IsWorkingTime(Owner owner, System.DateTime time)
+		private bool IsWorkingTime(Owner owner, System.Collections.Generic.List<TimeSlotSettings> levels, System.DateTime time)
 		{
-			System.Collections.Generic.List<TimeSlotSettings> levels = this.SettingsLevels(owner, time.Date);
 			DayOfWeekSettings weekday = owner.DayOfWeekSettings[time.DayOfWeek];
 			DefaultableBoolean workDay = DefaultableBoolean.Default;
 			TimeRangesCollection hours = null;
@@ -716,11 +713,12 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// the view's) working or non-working hour appearance, else the owner's color scheme's.</summary>
 		private System.Drawing.Color SlotBackColor(Owner owner, System.DateTime time)
 		{
-			foreach (TimeSlotSettings level in this.SettingsLevels(owner, time.Date))
+			System.Collections.Generic.List<TimeSlotSettings> levels = this.SettingsLevels(owner, time.Date);
+			foreach (TimeSlotSettings level in levels)
 				foreach (TimeRangeAppearance range in level.TimeRangeAppearances)
 					if (time.TimeOfDay >= range.TimeRange.StartTime && time.TimeOfDay < range.TimeRange.EndTime && range.Appearance != null && !range.Appearance.BackColor.IsEmpty)
 						return range.Appearance.BackColor;
-			bool working = this.IsWorkingTime(owner, time);
+			bool working = this.IsWorkingTime(owner, levels, time);
 			System.Drawing.Color color = working
 				? (owner.HasWorkingHourTimeSlotAppearance ? owner.WorkingHourTimeSlotAppearance.BackColor : System.Drawing.Color.Empty)
 				: (owner.HasNonWorkingHourTimeSlotAppearance ? owner.NonWorkingHourTimeSlotAppearance.BackColor : System.Drawing.Color.Empty);

@@ -320,9 +320,8 @@ namespace Infragistics.Win.UltraWinSchedule
 					AppearanceData look = new AppearanceData();
 					if (day != null && this.FilterDraw(day, g, DrawPhase.BeforeDrawElement, ref look))
 						continue;
-					if (!look.BackColor.IsEmpty)
-						using (System.Drawing.SolidBrush brush = new System.Drawing.SolidBrush(look.BackColor))
-							g.FillRectangle(brush, day.Rect);
+					if (day != null)
+						this.FillLook(g, day.Rect, look);
 					if (day != null && !day.IsTrailingDay && day.Day.Selected)
 						g.FillRectangle(System.Drawing.SystemBrushes.Highlight, day.Rect);
 					bool grey = day != null && (day.IsTrailingDay || !day.Day.Enabled);

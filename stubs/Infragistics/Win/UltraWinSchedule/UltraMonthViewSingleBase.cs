@@ -357,13 +357,5 @@ namespace Infragistics.Win.UltraWinSchedule
 				}
 			}
 		}
-
-		/// <summary>Fills the rectangle with the back colour the draw filter set, if any.</summary>
-		private void FillLook(System.Drawing.Graphics g, System.Drawing.Rectangle rect, AppearanceData look)
-		{
-			if (!look.BackColor.IsEmpty)
-				using (System.Drawing.SolidBrush brush = new System.Drawing.SolidBrush(look.BackColor))
-					g.FillRectangle(brush, rect);
-		}
 	}
 }

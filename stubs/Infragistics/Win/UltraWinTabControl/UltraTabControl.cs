@@ -451,12 +451,8 @@ namespace Infragistics.Win.UltraWinTabControl
 			int thumbWidth = this.ScrollTrackExtent > 0 ? this.ScrollTrackExtent : 60;
 			if (!this.IsMultiRow && this.ScrollButtons != Infragistics.Win.UltraWinTabs.TabScrollButtons.None)
 			{
-				System.Collections.Generic.List<HeaderPart> scroll = this.GetScrollParts();
-				int scrollWidth = 0;
-				foreach (HeaderPart part in scroll)
-					scrollWidth += part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth;
 				if (this.ScrollButtons == Infragistics.Win.UltraWinTabs.TabScrollButtons.Always || total > this.ClientSize.Width - buttons.Count * HeaderButtonWidth)
-					buttons.InsertRange(0, scroll);
+					buttons.InsertRange(0, this.GetScrollParts());
 			}
 			int buttonsWidth = 0;
 			foreach (HeaderPart part in buttons)
@@ -536,8 +532,12 @@ namespace Infragistics.Win.UltraWinTabControl
 		protected override void OnLayout(LayoutEventArgs e)
 		{
 			base.OnLayout(e);
-			if (this.selectedTab != null && this.selectedTab.TabPage != null && this.selectedTab.TabPage.Bounds != this.PageBounds)
-				this.selectedTab.TabPage.Bounds = this.PageBounds;
+			if (this.selectedTab != null && this.selectedTab.TabPage != null)
+			{
+				Rectangle bounds = this.PageBounds;
+				if (this.selectedTab.TabPage.Bounds != bounds)
+					this.selectedTab.TabPage.Bounds = bounds;
+			}
 		}
 
 		protected override void OnResize(EventArgs e)
@@ -559,7 +559,8 @@ namespace Infragistics.Win.UltraWinTabControl
 				if (this.selectedTab != null)
 					TextRenderer.DrawText(e.Graphics, this.selectedTab.Text, this.Font, new Rectangle(NotePageStripHeight, 0, Math.Max(0, this.ClientSize.Width - 2 * NotePageStripHeight), NotePageStripHeight), this.ForeColor, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
 			}
-			foreach (HeaderItem item in this.GetHeaderLayout())
+			System.Collections.Generic.List<HeaderItem> layout = this.GetHeaderLayout();
+			foreach (HeaderItem item in layout)
 			{
 				Rectangle bounds = item.Bounds;
 				switch (item.Part)
@@ -584,7 +585,7 @@ namespace Infragistics.Win.UltraWinTabControl
 					case HeaderPart.Thumb:
 						e.Graphics.FillRectangle(SystemBrushes.ControlLight, bounds);
 						e.Graphics.DrawRectangle(SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
-						ControlPaint.DrawButton(e.Graphics, this.GetThumbBounds(bounds), ButtonState.Normal);
+						ControlPaint.DrawButton(e.Graphics, this.GetThumbBounds(bounds, layout.Count(other => other.Part == HeaderPart.Tab)), ButtonState.Normal);
 						break;
 					case HeaderPart.Close:
 						ControlPaint.DrawButton(e.Graphics, bounds, ButtonState.Normal);
@@ -644,13 +645,9 @@ namespace Infragistics.Win.UltraWinTabControl
 		}
 
 		/// <summary>The thumb in the scroll track: as wide as the share of the tabs shown, placed by the first tab shown.</summary>
-		private Rectangle GetThumbBounds(Rectangle track)
+		private Rectangle GetThumbBounds(Rectangle track, int shown)
 		{
 			int count = Math.Max(1, this.GetVisibleTabs().Count);
-			int shown = 0;
-			foreach (HeaderItem item in this.GetHeaderLayout())
-				if (item.Part == HeaderPart.Tab)
-					shown++;
 			int width = Math.Max(8, track.Width * Math.Max(1, shown) / count);
 			int x = count > shown ? (track.Width - width) * this.firstTab / Math.Max(1, count - shown) : 0;
 			return new Rectangle(track.X + Math.Min(x, track.Width - width), track.Y, width, track.Height);

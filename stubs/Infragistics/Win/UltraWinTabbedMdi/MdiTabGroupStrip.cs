@@ -66,7 +66,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 
 		private T TabSetting<T>(MdiTab tab, Func<MdiTabSettings, T> setting)
 		{
-			return Pick(setting(tab.Settings), setting(this.Group.TabSettings), setting(this.manager.TabSettings));
+			return this.manager.ResolveTabSetting(tab, setting);
 		}
 
 		private T GroupSetting<T>(Func<MdiTabGroupSettings, T> setting)
@@ -99,11 +99,6 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			return tab == this.Group.SelectedTab;
 		}
 
-		private bool CanClose(MdiTab tab)
-		{
-			return tab != null && this.TabSetting(tab, s => s.AllowClose) != DefaultableBoolean.False && this.TabSetting(tab, s => s.TabCloseAction) != MdiTabCloseAction.None;
-		}
-
 		private TabCloseButtonLocation CloseLocation
 		{
 			get { return this.GroupSetting(s => s.CloseButtonLocation) == TabCloseButtonLocation.Default ? TabCloseButtonLocation.HeaderArea : this.GroupSetting(s => s.CloseButtonLocation); }
@@ -112,7 +107,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		/// <summary>Whether the tab shows a close button of its own (CloseButtonLocation Tab, per CloseButtonVisibility).</summary>
 		private bool HasCloseButton(MdiTab tab)
 		{
-			if (this.CloseLocation != TabCloseButtonLocation.Tab && this.CloseLocation != TabCloseButtonLocation.Tabs || !this.CanClose(tab))
+			if (this.CloseLocation != TabCloseButtonLocation.Tab && this.CloseLocation != TabCloseButtonLocation.Tabs || !this.manager.CanClose(tab))
 				return false;
 			switch (this.TabSetting(tab, s => s.CloseButtonVisibility))
 			{
@@ -169,7 +164,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 					total += widths[i] = this.TabWidth(tabs[i], bold);
 				int right = this.Width - 2;
 				int buttonY = top + (height - ButtonSize) / 2;
-				if (this.CloseLocation == TabCloseButtonLocation.HeaderArea && this.CanClose(this.Group.SelectedTab))
+				if (this.CloseLocation == TabCloseButtonLocation.HeaderArea && this.manager.CanClose(this.Group.SelectedTab))
 					this.closeButton = new Rectangle(right -= ButtonSize + 1, buttonY, ButtonSize, ButtonSize);
 				if (this.GroupSetting(s => s.ShowTabListButton) == DefaultableBoolean.True)
 					this.listButton = new Rectangle(right -= ButtonSize + 1, buttonY, ButtonSize, ButtonSize);

@@ -870,6 +870,12 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 				this.ActivateTab(tab);
 		}
 
+		/// <summary>Whether the tab can be closed (its AllowClose is not False and its TabCloseAction not None).</summary>
+		internal bool CanClose(MdiTab tab)
+		{
+			return tab != null && this.ResolveTabSetting(tab, s => s.AllowClose) != DefaultableBoolean.False && this.ResolveTabSetting(tab, s => s.TabCloseAction) != MdiTabCloseAction.None;
+		}
+
 		/// <summary>The close button: closes the tab's form (TabClosing can cancel), or hides it where TabCloseAction is Hide.</summary>
 		internal void CloseTab(MdiTab tab)
 		{
@@ -897,7 +903,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		internal void ShowContextMenu(MdiTab tab, Control control, Point point)
 		{
 			ContextMenu menu = new ContextMenu();
-			if (this.ResolveTabSetting(tab, s => s.AllowClose) != DefaultableBoolean.False && this.ResolveTabSetting(tab, s => s.TabCloseAction) != MdiTabCloseAction.None)
+			if (this.CanClose(tab))
 				menu.MenuItems.Add("&Close", (sender, e) => this.CloseTab(tab));
 			this.AddGroupItems(menu, tab, true);
 			MdiTabContextMenuEventArgs args = new MdiTabContextMenuEventArgs(tab, menu);

@@ -163,7 +163,7 @@ namespace Infragistics.Win.UltraWinToolTip
 			ToolTipTextStyle textStyle = info.ToolTipTextStyle != ToolTipTextStyle.Default ? info.ToolTipTextStyle : this.ToolTipTextStyle;
 			string formatted = info.ToolTipTextFormatted;
 			this.shownText = !string.IsNullOrEmpty(formatted) && textStyle != ToolTipTextStyle.Raw
-				? new Infragistics.Win.FormattedLinkLabel.UltraFormattedLinkLabel { Value = formatted }.Text : info.ToolTipText ?? string.Empty;
+				? Infragistics.Win.FormattedLinkLabel.UltraFormattedLinkLabel.PlainText(formatted) : info.ToolTipText ?? string.Empty;
 			this.shownTitle = this.popup.ToolTipTitle;
 			ToolTipImage image = info.ToolTipImage != ToolTipImage.Default ? info.ToolTipImage : this.ToolTipImage;
 			this.shownImage = image == ToolTipImage.Info ? SystemIcons.Information.ToBitmap() : image == ToolTipImage.Warning ? SystemIcons.Warning.ToBitmap()
@@ -239,15 +239,8 @@ namespace Infragistics.Win.UltraWinToolTip
 			{
 				g.FillRectangle(brush, bounds);
 				if (this.DisplayStyle == ToolTipDisplayStyle.BalloonTip || this.DisplayStyle == ToolTipDisplayStyle.BalloonTipWithImage)
-					using (GraphicsPath path = new GraphicsPath())
+					using (GraphicsPath path = AppearancePainting.RoundedRectangle(new Rectangle(bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1), 12))
 					{
-						Rectangle r = new Rectangle(bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
-						int d = 12;
-						path.AddArc(r.X, r.Y, d, d, 180, 90);
-						path.AddArc(r.Right - d, r.Y, d, d, 270, 90);
-						path.AddArc(r.Right - d, r.Bottom - d, d, d, 0, 90);
-						path.AddArc(r.X, r.Bottom - d, d, d, 90, 90);
-						path.CloseFigure();
 						g.SmoothingMode = SmoothingMode.AntiAlias;
 						g.DrawPath(pen, path);
 						g.SmoothingMode = SmoothingMode.Default;

@@ -268,15 +268,9 @@ namespace Infragistics.Win.UltraWinToolbars
 		private GroupBox CreateCollapsedGroup(RibbonGroup group)
 		{
 			string caption = group.Caption ?? group.Key;
-			GroupBox box = new GroupBox { Text = caption, Height = GroupRowHeight - 6, Margin = new Padding(2, 0, 2, 0) };
-			ToolStrip strip = new ToolStrip { GripStyle = ToolStripGripStyle.Hidden, Dock = DockStyle.None, AutoSize = true, CanOverflow = false, BackColor = SystemColors.Control, Location = new Point(4, 16) };
+			ToolStrip strip = CreateGroupStrip();
 			ToolStripButton button = new ToolStripButton(caption + " \u25BE") { TextImageRelation = TextImageRelation.ImageAboveText, AutoToolTip = false, Tag = group };
-			object image = group.Settings.CollapsedAppearance.Image;
-			ImageList images = this.manager.ImageListLarge ?? this.manager.ImageListSmall;
-			if (image is int && images != null && (int)image >= 0 && (int)image < images.Images.Count)
-				image = images.Images[(int)image];
-			if (image is Image)
-				button.Image = (Image)image;
+			button.Image = ToolItems.GetImage(this.manager, group.Settings.CollapsedAppearance);
 			button.Click += (sender, e) =>
 			{
 				if (this.manager.OnBeforeRibbonGroupDropDown(group))
@@ -294,18 +288,30 @@ namespace Infragistics.Win.UltraWinToolbars
 				this.manager.OnAfterRibbonGroupDropDown(group);
 			};
 			strip.Items.Add(button);
+			return CreateBox(caption, strip);
+		}
+
+		private static ToolStrip CreateGroupStrip()
+		{
+			return new ToolStrip { GripStyle = ToolStripGripStyle.Hidden, Dock = DockStyle.None, AutoSize = true, CanOverflow = false, BackColor = SystemColors.Control, Location = new Point(4, 16) };
+		}
+
+		/// <summary>A box with the caption around the strip (sized to it), as a group shows on the ribbon.</summary>
+		private static GroupBox CreateBox(string caption, ToolStrip strip)
+		{
+			GroupBox box = new GroupBox { Text = caption, Height = GroupRowHeight - 6, Margin = new Padding(2, 0, 2, 0) };
 			box.Controls.Add(strip);
-			strip.Size = strip.GetPreferredSize(Size.Empty);
-			strip.Top = System.Math.Max(16, (box.Height - strip.Height + 10) / 2);
-			box.Width = System.Math.Max(strip.Width + 10, TextRenderer.MeasureText(caption, box.Font).Width + 16);
+			Size stripSize = strip.GetPreferredSize(Size.Empty);
+			strip.Size = stripSize;
+			strip.Top = System.Math.Max(16, (box.Height - stripSize.Height + 10) / 2);
+			box.Width = System.Math.Max(stripSize.Width + 10, TextRenderer.MeasureText(caption, box.Font).Width + 16);
 			return box;
 		}
 
 		/// <summary>A group: a box with the group's caption around a row of its tools, and a launcher button where the group names a dialog box launcher tool.</summary>
 		private GroupBox CreateGroupBox(RibbonGroup group, ToolStripDropDown closeOnClick)
 		{
-			GroupBox box = new GroupBox { Text = group.Caption ?? group.Key, Height = GroupRowHeight - 6, Margin = new Padding(2, 0, 2, 0) };
-			ToolStrip tools = new ToolStrip { GripStyle = ToolStripGripStyle.Hidden, Dock = DockStyle.None, AutoSize = true, CanOverflow = false, BackColor = SystemColors.Control, Location = new Point(4, 16) };
+			ToolStrip tools = CreateGroupStrip();
 			foreach (ToolBase instance in group.Tools)
 			{
 				RibbonToolSize size = instance.InstanceProps.PreferredSizeOnRibbon != RibbonToolSize.Default ? instance.InstanceProps.PreferredSizeOnRibbon
@@ -340,15 +346,11 @@ namespace Infragistics.Win.UltraWinToolbars
 			if (closeOnClick != null)
 				tools.ItemClicked += (sender, e) => { if (!(e.ClickedItem is ToolStripDropDownItem)) closeOnClick.Close(); };
 			tools.ContextMenuStrip = this.RibbonMenu;
-			box.ContextMenuStrip = this.RibbonMenu;
 			foreach (RibbonTab tab in this.ribbon.Tabs)
 				if (tab.Groups.Contains(group))
 					ToolBadges.Attach(tools, this.manager, tab.NotificationBadgeSettings);
-			box.Controls.Add(tools);
-			Size toolsSize = tools.GetPreferredSize(Size.Empty);
-			tools.Size = toolsSize;
-			tools.Top = System.Math.Max(16, (box.Height - toolsSize.Height + 10) / 2);
-			box.Width = System.Math.Max(toolsSize.Width + 10, TextRenderer.MeasureText(box.Text, box.Font).Width + 16);
+			GroupBox box = CreateBox(group.Caption ?? group.Key, tools);
+			box.ContextMenuStrip = this.RibbonMenu;
 			return box;
 		}
 
@@ -727,9 +729,7 @@ namespace Infragistics.Win.UltraWinToolbars
 					}
 					else if (group != null || tool != null)
 					{
-						tip = group != null ? group.KeyTip : level == 0 ? null : tool.SharedProps.KeyTip;
-						if (level == 0)
-							tip = (this.keyTips.Count + 1).ToString();
+						tip = level == 0 ? (this.keyTips.Count + 1).ToString() : group != null ? group.KeyTip : tool.SharedProps.KeyTip;
 						act = () =>
 						{
 							this.HideKeyTips();
@@ -748,9 +748,10 @@ namespace Infragistics.Win.UltraWinToolbars
 					if (string.IsNullOrEmpty(tip))
 					{
 						string letters = new string((shown.Text ?? string.Empty).Where(char.IsLetterOrDigit).ToArray()).ToUpperInvariant();
-						tip = letters.Length > 0 ? letters.Substring(0, 1) : "K";
+						string first = letters.Length > 0 ? letters.Substring(0, 1) : "K";
+						tip = first;
 						for (int n = 1; taken.Contains(tip); n++)
-							tip = (letters.Length > 0 ? letters.Substring(0, 1) : "K") + n;
+							tip = first + n;
 					}
 					tip = tip.ToUpperInvariant();
 					taken.Add(tip);

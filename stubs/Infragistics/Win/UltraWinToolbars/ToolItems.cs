@@ -34,6 +34,16 @@ namespace Infragistics.Win.UltraWinToolbars
 			return tool.CustomizedImage;
 		}
 
+		/// <summary>An appearance's image: an Image, or an index into the manager's large (else small) image list; null if none.</summary>
+		internal static Image GetImage(UltraToolbarsManager manager, Appearance appearance)
+		{
+			object image = appearance.Image;
+			ImageList images = manager.ImageListLarge ?? manager.ImageListSmall;
+			if (image is int && images != null && (int)image >= 0 && (int)image < images.Images.Count)
+				image = images.Images[(int)image];
+			return image as Image;
+		}
+
 		/// <summary>The item that shows the tool (null for a hidden tool): a combo box, text box, label, a drop-down for popup menus,
 		/// list and gallery tools, else a button (checked for a pressed state button) whose click does the tool's click.
 		/// menuStyle makes menu-bar items; size is the tool's size on a ribbon (Large puts the image above the text); a button shown in a
@@ -280,20 +290,17 @@ namespace Infragistics.Win.UltraWinToolbars
 			bool selected = galleryItem.Key == gallery.SelectedItemKey;
 			Label tile = new Label { AutoSize = false, Size = cell, Margin = new Padding(2), BorderStyle = selected ? BorderStyle.FixedSingle : BorderStyle.None };
 			tile.BackColor = appearance.BackColor.IsEmpty ? SystemColors.Window : appearance.BackColor;
-			object image = appearance.Image;
-			ImageList images = manager.ImageListLarge ?? manager.ImageListSmall;
-			if (image is int && images != null && (int)image >= 0 && (int)image < images.Images.Count)
-				image = images.Images[(int)image];
-			if (image is Image)
+			Image image = GetImage(manager, appearance);
+			if (image != null)
 			{
-				tile.Image = (Image)image;
+				tile.Image = image;
 				tile.ImageAlign = showText ? ContentAlignment.TopCenter : ContentAlignment.MiddleCenter;
 			}
 			string title = galleryItem.Title ?? galleryItem.Key;
 			if (showText)
 			{
 				tile.Text = title;
-				tile.TextAlign = image is Image ? ContentAlignment.BottomCenter : ContentAlignment.MiddleCenter;
+				tile.TextAlign = image != null ? ContentAlignment.BottomCenter : ContentAlignment.MiddleCenter;
 			}
 			tips.SetToolTip(tile, string.IsNullOrEmpty(galleryItem.ToolTipText) ? title : galleryItem.ToolTipText);
 			// The item under the mouse is framed (drawn: a changed border style makes the label anew under Mono, which enters it again).

@@ -875,6 +875,12 @@ namespace Infragistics.Win.UltraWinTree
 		private bool horizontalBar;
 		private int horizontalThumbDrag = -1;
 
+		/// <summary>The scroll bars' sizes as the ScrollBarLook says (0: the usual width).</summary>
+		private int VerticalBarWidth
+		{
+			get { return this.ScrollBarLook.VerticalScrollBarWidth > 0 ? this.ScrollBarLook.VerticalScrollBarWidth : ScrollBarWidth; }
+		}
+
 		private int HorizontalBarHeight
 		{
 			get { return this.ScrollBarLook.HorizontalScrollBarHeight > 0 ? this.ScrollBarLook.HorizontalScrollBarHeight : ScrollBarWidth; }
@@ -889,11 +895,7 @@ namespace Infragistics.Win.UltraWinTree
 		/// <summary>The width the nodes are shown in (left of the vertical bar).</summary>
 		private int NodeAreaWidth
 		{
-			get
-			{
-				int barWidth = this.ScrollBarLook.VerticalScrollBarWidth > 0 ? this.ScrollBarLook.VerticalScrollBarWidth : ScrollBarWidth;
-				return Math.Max(0, this.ClientSize.Width - (this.contentHeight > this.ViewHeight ? barWidth : 0));
-			}
+			get { return Math.Max(0, this.ClientSize.Width - (this.contentHeight > this.ViewHeight ? this.VerticalBarWidth : 0)); }
 		}
 
 		/// <summary>The thumb of the horizontal scroll bar: its length the part of the labels' width in view, its place the scroll position.</summary>
@@ -978,7 +980,7 @@ namespace Infragistics.Win.UltraWinTree
 		/// <summary>What the node's label shows: in the free-form and Outlook Express views, a node with cell values shows its column set's visible cells (in the free-form view each after its column's caption unless the set's LabelPosition is None; formatted, a value list's text for its value); else its text.</summary>
 		private string GetLabelText(UltraTreeNode node)
 		{
-			UltraTreeColumnSet columnSet = this.ViewStyle == ViewStyle.FreeForm || (this.ViewStyle == ViewStyle.OutlookExpress || this.ViewStyle == ViewStyle.Grid) ? node.DisplayColumnSetResolved : null;
+			UltraTreeColumnSet columnSet = this.ViewStyle == ViewStyle.FreeForm || this.IsColumnView ? node.DisplayColumnSetResolved : null;
 			if (columnSet == null)
 				return this.GetDisplayText(node);
 			List<string> parts = new List<string>();
@@ -990,7 +992,7 @@ namespace Infragistics.Win.UltraWinTree
 				if (!column.Visible || IsChapteredColumn(column))
 					continue;
 				string text = GetCellText(node, column);
-				parts.Add(columnSet.LabelPosition == NodeLayoutLabelPosition.None || (this.ViewStyle == ViewStyle.OutlookExpress || this.ViewStyle == ViewStyle.Grid) ? text : (column.Text ?? column.Key) + ": " + text);
+				parts.Add(columnSet.LabelPosition == NodeLayoutLabelPosition.None || this.IsColumnView ? text : (column.Text ?? column.Key) + ": " + text);
 			}
 			return anyValue ? string.Join("   ", parts) : this.GetDisplayText(node);
 		}
@@ -1004,6 +1006,12 @@ namespace Infragistics.Win.UltraWinTree
 				: column.ValueList != null ? column.ValueList.GetText(value, ref index) ?? value.ToString()
 				: value is IFormattable && !string.IsNullOrEmpty(column.Format) ? ((IFormattable)value).ToString(column.Format, null)
 				: value.ToString();
+		}
+
+		/// <summary>Whether the view shows the cells side by side without captions (the Outlook Express and Grid views).</summary>
+		private bool IsColumnView
+		{
+			get { return this.ViewStyle == ViewStyle.OutlookExpress || this.ViewStyle == ViewStyle.Grid; }
 		}
 
 		/// <summary>A column of a bound list field that holds a list (a child band): it shows no cell.</summary>
@@ -1023,7 +1031,7 @@ namespace Infragistics.Win.UltraWinTree
 		/// <summary>The column set whose cells the node shows, or null where it shows its text.</summary>
 		private UltraTreeColumnSet GetCellColumnSet(UltraTreeNode node)
 		{
-			UltraTreeColumnSet columnSet = this.ViewStyle == ViewStyle.FreeForm || (this.ViewStyle == ViewStyle.OutlookExpress || this.ViewStyle == ViewStyle.Grid) ? node.DisplayColumnSetResolved : null;
+			UltraTreeColumnSet columnSet = this.ViewStyle == ViewStyle.FreeForm || this.IsColumnView ? node.DisplayColumnSetResolved : null;
 			if (columnSet == null || this.GetNodeEditor(node) != null)
 				return null;
 			foreach (UltraTreeNodeColumn column in columnSet.Columns)
@@ -1086,7 +1094,7 @@ namespace Infragistics.Win.UltraWinTree
 				places.Add(place);
 				total += place.LabelWidth + place.CellWidth + CellGap;
 			}
-			if ((this.ViewStyle == ViewStyle.OutlookExpress || this.ViewStyle == ViewStyle.Grid) && this.ColumnSettings.AutoFitColumns == AutoFitColumns.ResizeAllColumns && total > 0 && available > places.Count * (CellGap + 8))
+			if (this.IsColumnView && this.ColumnSettings.AutoFitColumns == AutoFitColumns.ResizeAllColumns && total > 0 && available > places.Count * (CellGap + 8))
 			{
 				int room = available - places.Count * CellGap, given = 0;
 				for (int i = 0; i < places.Count; i++)
@@ -1272,7 +1280,7 @@ namespace Infragistics.Win.UltraWinTree
 				List<UltraTreeNode> visible = this.GetVisibleNodes();
 				// The bars are as wide as the ScrollBarLook says (0: the usual width). A horizontal bar shows while the
 				// widest label reaches past the node area.
-				int barWidth = this.ScrollBarLook.VerticalScrollBarWidth > 0 ? this.ScrollBarLook.VerticalScrollBarWidth : ScrollBarWidth;
+				int barWidth = this.VerticalBarWidth;
 				int barHeight = this.HorizontalBarHeight;
 				int widest = 0;
 				foreach (UltraTreeNode node in visible)
@@ -1728,21 +1736,12 @@ namespace Infragistics.Win.UltraWinTree
 			{
 				this.PaintCell(graphics, (NodeCellUIElement)element);
 			}
-			else if (element is HorizontalScrollbarUIElement)
+			else if (element is HorizontalScrollbarUIElement || element is VerticalScrollbarUIElement)
 			{
 				Rectangle bar = element.Rect;
 				graphics.FillRectangle(SystemBrushes.ScrollBar, bar);
-				Rectangle thumb = this.GetHorizontalThumb(bar);
+				Rectangle thumb = element is HorizontalScrollbarUIElement ? this.GetHorizontalThumb(bar) : this.GetScrollThumb(bar);
 				ControlPaint.DrawBorder(graphics, thumb, SystemColors.ControlDark, ButtonBorderStyle.Solid);
-				thumb.Inflate(-1, -1);
-				graphics.FillRectangle(SystemBrushes.ControlDark, thumb);
-			}
-			else if (element is VerticalScrollbarUIElement)
-			{
-				Rectangle bar = element.Rect;
-				graphics.FillRectangle(SystemBrushes.ScrollBar, bar);
-				ControlPaint.DrawBorder(graphics, this.GetScrollThumb(bar), SystemColors.ControlDark, ButtonBorderStyle.Solid);
-				Rectangle thumb = this.GetScrollThumb(bar);
 				thumb.Inflate(-1, -1);
 				graphics.FillRectangle(SystemBrushes.ControlDark, thumb);
 			}
@@ -1792,16 +1791,7 @@ namespace Infragistics.Win.UltraWinTree
 				using (SolidBrush brush = new SolidBrush(appearance.BackColor))
 					graphics.FillRectangle(brush, label);
 			}
-			UIElementBorderStyle borderStyle = this.ResolveBorderStyleNode(node);
-			if (borderStyle != UIElementBorderStyle.Default && borderStyle != UIElementBorderStyle.None && label.Width > 0 && label.Height > 0)
-			{
-				using (Pen pen = new Pen(appearance.BorderColor.IsEmpty ? SystemColors.ControlDark : appearance.BorderColor))
-				{
-					if (borderStyle == UIElementBorderStyle.Dotted)
-						pen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot;
-					graphics.DrawRectangle(pen, label.X, label.Y, label.Width - 1, label.Height - 1);
-				}
-			}
+			DrawLabelBorder(graphics, label, this.ResolveBorderStyleNode(node), appearance.BorderColor);
 			Rectangle textBounds = label;
 			if (this.ShowsEditorButton(node))
 			{
@@ -1814,6 +1804,19 @@ namespace Infragistics.Win.UltraWinTree
 			bool multiline = this.ResolveSetting(node, o => o.Multiline, DefaultableBoolean.Default) == DefaultableBoolean.True;
 			TextRenderer.DrawText(graphics, multiline ? element.Text : OneLine(element.Text), this.Font, textBounds, appearance.ForeColor.IsEmpty ? this.ForeColor : appearance.ForeColor,
 				TextFormatFlags.Left | TextFormatFlags.NoPrefix | TextFormatFlags.EndEllipsis | (multiline ? TextFormatFlags.WordBreak | TextFormatFlags.Top : TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine));
+		}
+
+		/// <summary>A label's or cell's border in the style (none for Default and None; Dotted dotted, else solid), in the colour given, else ControlDark.</summary>
+		private static void DrawLabelBorder(Graphics graphics, Rectangle rect, UIElementBorderStyle style, Color color)
+		{
+			if (style == UIElementBorderStyle.Default || style == UIElementBorderStyle.None || rect.Width <= 0 || rect.Height <= 0)
+				return;
+			using (Pen pen = new Pen(color.IsEmpty ? SystemColors.ControlDark : color))
+			{
+				if (style == UIElementBorderStyle.Dotted)
+					pen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot;
+				graphics.DrawRectangle(pen, rect.X, rect.Y, rect.Width - 1, rect.Height - 1);
+			}
 		}
 
 		/// <summary>A cell: its caption (where labels show) in the node's colour, then its value on the cell's resolved appearance, with the border its BorderStyleCell asks for; the active cell has a focus rectangle while the tree has the focus.</summary>
@@ -1841,16 +1844,7 @@ namespace Infragistics.Win.UltraWinTree
 					: new SolidBrush(appearance.BackColor))
 					graphics.FillRectangle(brush, rect);
 			}
-			UIElementBorderStyle borderStyle = this.ResolveBorderStyleCell(cell.Column);
-			if (borderStyle != UIElementBorderStyle.Default && borderStyle != UIElementBorderStyle.None)
-			{
-				using (Pen pen = new Pen(appearance.BorderColor.IsEmpty ? SystemColors.ControlDark : appearance.BorderColor))
-				{
-					if (borderStyle == UIElementBorderStyle.Dotted)
-						pen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot;
-					graphics.DrawRectangle(pen, rect.X, rect.Y, rect.Width - 1, rect.Height - 1);
-				}
-			}
+			DrawLabelBorder(graphics, rect, this.ResolveBorderStyleCell(cell.Column), appearance.BorderColor);
 			using (Font font = appearance.CreateFont(this.Font))
 				TextRenderer.DrawText(graphics, GetCellText(cell.Node, cell.Column), font ?? this.Font, Rectangle.Inflate(rect, -2, 0), appearance.ForeColor.IsEmpty ? nodeForeColor : appearance.ForeColor, flags | TextFormatFlags.EndEllipsis);
 			if (cell == this.activeCell && this.Focused)

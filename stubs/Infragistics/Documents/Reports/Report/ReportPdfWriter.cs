@@ -423,7 +423,6 @@ namespace Infragistics.Documents.Reports.Report
 			// Each band (a row of items, or a page of columns): what it draws at its x, one item under the other.
 			List<List<KeyValuePair<float, List<Strip>>>> bands = new List<List<KeyValuePair<float, List<Strip>>>>();
 			List<float> heights = new List<float>();
-			Func<List<Strip>, float> total = list => { float h = 0; foreach (Strip s in list) h += s.Height; return h; };
 			if (flow.Columns.Count == 0)
 			{
 				for (int i = 0; i < items.Count; )
@@ -441,7 +440,7 @@ namespace Infragistics.Documents.Reports.Report
 						AddStrips(new[] { item }, innerX + used, inner, own, measure);
 						own = Inline(own);
 						band.Add(new KeyValuePair<float, List<Strip>>(0, own));
-						height = Math.Max(height, total(own));
+						height = Math.Max(height, Total(own));
 						used += slot;
 						i++;
 					}
@@ -479,8 +478,8 @@ namespace Infragistics.Documents.Reports.Report
 					for (int c = 0; c < flow.Columns.Count && i < items.Count; c++)
 					{
 						float used = 0;
-						while (i < items.Count && (used == 0 || used + total(laid[i, c]) <= limit))
-							used += total(laid[i++, c]);
+						while (i < items.Count && (used == 0 || used + Total(laid[i, c]) <= limit))
+							used += Total(laid[i++, c]);
 					}
 					return i;
 				};
@@ -504,10 +503,10 @@ namespace Infragistics.Documents.Reports.Report
 					for (int c = 0; c < flow.Columns.Count && i < items.Count; c++)
 					{
 						List<Strip> column = new List<Strip>();
-						while (i < items.Count && (column.Count == 0 || total(column) + total(laid[i, c]) <= limit))
+						while (i < items.Count && (column.Count == 0 || Total(column) + Total(laid[i, c]) <= limit))
 							column.AddRange(laid[i++, c]);
 						band.Add(new KeyValuePair<float, List<Strip>>(0, column));
-						height = Math.Max(height, total(column));
+						height = Math.Max(height, Total(column));
 					}
 					first = i;
 					bands.Add(band);

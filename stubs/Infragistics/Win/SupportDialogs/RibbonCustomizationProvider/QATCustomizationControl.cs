@@ -58,7 +58,7 @@ namespace Infragistics.Win.SupportDialogs.RibbonCustomizationProvider
 			this.shown.Items.Clear();
 			foreach (ToolBase tool in this.tools)
 			{
-				ToolBase shared = this.ToolbarsManager.Tools.Exists(tool.Key) ? this.ToolbarsManager.Tools[tool.Key] : tool;
+				ToolBase shared = ToolItems.Resolve(this.ToolbarsManager, tool);
 				this.shown.Items.Add(CaptionOf(shared));
 			}
 			if (selected >= 0 && selected < this.tools.Count)

@@ -143,7 +143,7 @@ namespace Infragistics.Win.SupportDialogs.RibbonCustomizationProvider
 					groupNode.Checked = group.Visible;
 					foreach (ToolBase instance in group.Tools)
 					{
-						ToolBase shared = this.ToolbarsManager.Tools.Exists(instance.Key) ? this.ToolbarsManager.Tools[instance.Key] : instance;
+						ToolBase shared = ToolItems.Resolve(this.ToolbarsManager, instance);
 						groupNode.Nodes.Add(new TreeNode(CaptionOf(shared)) { Tag = instance, Checked = true });
 					}
 				}
@@ -174,12 +174,10 @@ namespace Infragistics.Win.SupportDialogs.RibbonCustomizationProvider
 					tab.Groups.Add(group);
 				for (int i = 0; i < groups.Count; i++)
 				{
-					List<ToolBase> instances = new List<ToolBase>();
-					foreach (TreeNode toolNode in tabNode.Nodes[i].Nodes)
-						instances.Add((ToolBase)toolNode.Tag);
 					groups[i].Tools.Clear();
-					foreach (ToolBase instance in instances)
+					foreach (TreeNode toolNode in tabNode.Nodes[i].Nodes)
 					{
+						ToolBase instance = (ToolBase)toolNode.Tag;
 						// A tool added is a new instance of the manager's tool; one the group had stays as it was placed.
 						if (this.ToolbarsManager.Tools.Exists(instance.Key) && this.ToolbarsManager.Tools[instance.Key] == instance)
 							groups[i].Tools.AddTool(instance.Key);

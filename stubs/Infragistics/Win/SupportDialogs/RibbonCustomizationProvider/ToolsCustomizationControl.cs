@@ -142,7 +142,7 @@ namespace Infragistics.Win.SupportDialogs.RibbonCustomizationProvider
 					tools.AddRange(group.Tools);
 			foreach (ToolBase instance in tools)
 			{
-				ToolBase tool = this.toolbarsManager.Tools.Exists(instance.Key) ? this.toolbarsManager.Tools[instance.Key] : instance;
+				ToolBase tool = ToolItems.Resolve(this.toolbarsManager, instance);
 				if (this.commandTools.Contains(tool) || tool is LabelTool)
 					continue;
 				this.commandTools.Add(tool);
