@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Builds every project (the solutions the browser reads, then the tests) and, with "test",
-# runs all test assemblies in one xunit console call under Mono and Xvfb.
+# runs all test assemblies in a few xunit console calls under Mono and Xvfb.
 set -euo pipefail
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
@@ -15,13 +15,25 @@ done
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 runner="$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
 mapfile -t assemblies < <(ls tests/bin/*/*.Tests.dll)
-rm -f tests/bin/results.xml
-status=0
-timeout 2400 xvfb-run -a -s "-screen 0 1280x1024x24 -maxclients 1024" mono "$runner" "${assemblies[@]}" -noshadow -parallel none -xml tests/bin/results.xml || status=$?
-python3 - <<'PY'
-import xml.etree.ElementTree as ET
-r = ET.parse('tests/bin/results.xml').getroot()
-n = lambda k: sum(int(a.get(k, 0)) for a in r.iter('assembly'))
-print(f"{n('passed')} passed, {n('failed') + n('errors')} failed, {n('skipped')} skipped")
+rm -f tests/bin/results-*.xml
+# The assemblies run in a few runner calls, each with its own time limit. Mono can deadlock or crash
+# while a runner unloads an assembly (a runtime fault, not a test's): a call that ends without writing
+# its results is run once more; a call that wrote them (failed tests included) is never run again.
+chunks=6 per=$(( (${#assemblies[@]} + 5) / 6 ))
+for ((c = 0; c < chunks; c++)); do
+  part=("${assemblies[@]:c*per:per}")
+  [ ${#part[@]} -gt 0 ] || continue
+  for try in 1 2; do
+    timeout -k 30 1200 xvfb-run -a -s "-screen 0 1280x1024x24 -maxclients 1024" mono "$runner" "${part[@]}" -noshadow -parallel none -xml tests/bin/results-$c.xml || true
+    [ -s tests/bin/results-$c.xml ] && break
+    echo "== runner call $((c + 1)) of $chunks ended without results (try $try)"
+  done
+done
+python3 - "${#assemblies[@]}" <<'PY'
+import glob, sys, xml.etree.ElementTree as ET
+ran = [a for f in glob.glob('tests/bin/results-*.xml') for a in ET.parse(f).getroot().iter('assembly')]
+n = lambda k: sum(int(a.get(k, 0)) for a in ran)
+missing = int(sys.argv[1]) - len(ran)
+print(f"{n('passed')} passed, {n('failed') + n('errors')} failed, {n('skipped')} skipped" + (f", {missing} test assemblies without results" if missing else ""))
+sys.exit(1 if n('failed') + n('errors') or missing else 0)
 PY
-exit $status

@@ -84,6 +84,7 @@ namespace AppointmentDialog2007_CS
 
 		private bool isInitializing = false;
 		private bool modified = false;
+		private bool endBeforeStart = false;
 		private bool isExistingAppointment = false;
 
 		private bool timeZonesVisible = true;
@@ -1963,9 +1964,12 @@ namespace AppointmentDialog2007_CS
 				// changing the end time
 				if ( validTimeStart && validTimeEnd )
 				{
-					// An end time earlier than the start is read as the next day. For example,
-					// start 23:00 and end 00:30 moves the end date forward one day.
-					if ( timeEnd.Subtract( timeStart ).TotalMinutes < 0 )
+					// An end time that becomes earlier than the start is read as the next day. For
+					// example, start 23:00 and end 00:30 moves the end date forward one day, once:
+					// further changes that keep the end before the start (each key typed) leave it.
+					bool endBeforeStart = timeEnd.Subtract( timeStart ).TotalMinutes < 0, wasBeforeStart = this.endBeforeStart;
+					this.endBeforeStart = endBeforeStart;
+					if ( endBeforeStart && !wasBeforeStart )
 					{
 						DateTime dateTime = (DateTime)this.dtpEndTime.Value;
 						// Setting the end date raises this handler again for dtpEndTime, and that

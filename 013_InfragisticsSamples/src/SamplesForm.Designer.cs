@@ -171,10 +171,10 @@ namespace Infragistics.Samples
             this.tableLayoutPanel1.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 8F));
             this.tableLayoutPanel1.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 101F));
             this.tableLayoutPanel1.ColumnStyles.Add(new System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 4F));
-            this.tableLayoutPanel1.Controls.Add(this.utbValueChangeInterval, 3, 9);
+            this.tableLayoutPanel1.Controls.Add(this.utbValueChangeInterval, 3, 2);
             this.tableLayoutPanel1.Controls.Add(this.lblTransitionDuration, 1, 1);
             this.tableLayoutPanel1.Controls.Add(this.utbTransitionDuration, 3, 1);
-            this.tableLayoutPanel1.Controls.Add(this.lblValueChangeInterval, 1, 9);
+            this.tableLayoutPanel1.Controls.Add(this.lblValueChangeInterval, 1, 2);
             this.tableLayoutPanel1.Dock = System.Windows.Forms.DockStyle.Top;
             this.tableLayoutPanel1.Location = new System.Drawing.Point(0, 0);
             this.tableLayoutPanel1.Name = "tableLayoutPanel1";

@@ -243,7 +243,7 @@ Public Class RTFDocumentForm
     ''' Mirrors the selection's font, style and alignment into the toolbar tools without applying
     ''' them back.
     ''' </summary>
-    Private Sub richTextBox1_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub richTextBox1_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles richTextBox1.SelectionChanged
         Dim tool As StateButtonTool = Nothing
 
         ' Suppresses ToolValueChanged while the toolbar is synced to the selection. Otherwise

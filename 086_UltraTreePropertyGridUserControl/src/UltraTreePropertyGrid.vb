@@ -106,8 +106,8 @@ Public Class UltraTreePropertyGrid
             If categorized Then
                 nameColumn.SortComparer = New CategoricalSortComparer
             Else
-                ' With no sorting, nodes keep the order of PropertyNames.
-                nameColumn.SortType = SortType.None
+                ' PropertyNames come in reflection order, so the names are sorted here.
+                nameColumn.SortType = SortType.Ascending
             End If
             ' Only the top-level category nodes are expanded; property nodes stay collapsed.
             If categorized Then

@@ -28,11 +28,11 @@ Public Class MainForm
         If UltraGrid1.DisplayLayout.ValueLists.Exists("vList") = False Then
             Dim v As Infragistics.Win.ValueList = UltraGrid1.DisplayLayout.ValueLists.Add("vList")
 
-            v.ValueListItems.Add(1, "Apple")
-            v.ValueListItems.Add(2, "IBM")
-            v.ValueListItems.Add(3, "SONY")
-            v.ValueListItems.Add(4, "DELL")
-            v.ValueListItems.Add(5, "Toshiba")
+            v.ValueListItems.Add("Apple")
+            v.ValueListItems.Add("IBM")
+            v.ValueListItems.Add("SONY")
+            v.ValueListItems.Add("DELL")
+            v.ValueListItems.Add("Toshiba")
 
             Dim clm = UltraGrid1.DisplayLayout.Bands(0).Columns("Computer")
             clm.ValueList = v

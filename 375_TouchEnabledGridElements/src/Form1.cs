@@ -101,7 +101,7 @@ namespace TouchEnabledGridElements
 
         /// <summary>
         /// This toggles between Default and False on band 0 only. With Default, band 0 inherits the
-        /// layout-level Override.RowSelectors, which InitializeComponent sets to False.
+        /// layout-level Override.RowSelectors, which is left at Default, so the row selectors show.
         /// </summary>
         private void chkEnableRowSelectors_CheckedChanged(object sender, System.EventArgs e)
         {
@@ -483,7 +483,6 @@ namespace TouchEnabledGridElements
             appearance13.BackColor = System.Drawing.SystemColors.Window;
             appearance13.BorderColor = System.Drawing.Color.Silver;
             this.ultraGrid1.DisplayLayout.Override.RowAppearance = appearance13;
-            this.ultraGrid1.DisplayLayout.Override.RowSelectors = Infragistics.Win.DefaultableBoolean.False;
             appearance14.BackColor = System.Drawing.SystemColors.ControlLight;
             this.ultraGrid1.DisplayLayout.Override.TemplateAddRowAppearance = appearance14;
             this.ultraGrid1.DisplayLayout.ScrollBounds = Infragistics.Win.UltraWinGrid.ScrollBounds.ScrollToFill;

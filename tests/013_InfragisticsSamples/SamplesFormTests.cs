@@ -52,6 +52,16 @@ namespace InfragisticsSamples013.Tests
         }
 
         [Fact]
+        public void IntervalTrackBarAndLabel_ShowInTheOptionsPanel_BelowTheTransitionRow()
+        {
+            Application.DoEvents();
+            Control bar = this.Find<UltraTrackBar>("utbValueChangeInterval"), label = this.Find<Control>("lblValueChangeInterval");
+            Control panel = bar.Parent;
+            Assert.True(bar.Bottom <= panel.ClientSize.Height && label.Bottom <= panel.ClientSize.Height);
+            Assert.True(bar.Top >= this.Find<UltraTrackBar>("utbTransitionDuration").Bottom && bar.Width > 0 && bar.Height > 0);
+        }
+
+        [Fact]
         public void IntervalTrackBar_SetsTheTimer_WhoseTicksMoveTheGaugeTo20To69()
         {
             UltraRadialGauge gauge = FindGauge(this.form);

@@ -51,5 +51,29 @@ namespace InfragisticsSamples014.Tests
                 Thread.CurrentThread.CurrentCulture = culture;
             }
         }
+    
+        /// <summary>The C# Sample Code button opens the code viewer titled in plain text.</summary>
+        [Fact]
+        public void SampleCodeButton_OpensTheViewerWithAPlainTitle()
+        {
+            const string key = @"Infragistics\NetAdvantage\Net\Full\WinForms\CLR4x\Version20.2\SamplesDirectory";
+            string samples = System.IO.Path.GetFullPath(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "Samples"));
+            using (Microsoft.Win32.RegistryKey k = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(key))
+                k.SetValue(null, samples);
+            var form = new SampleForm();
+            try
+            {
+                form.Show();
+                ((System.Windows.Forms.Button)form.Controls.Find("btnCSCode", true).Single()).PerformClick();
+                var viewer = System.Windows.Forms.Application.OpenForms.OfType<Infragistics.Extension.CodeViewer>().Single();
+                Assert.Equal("Code Viewer", viewer.Text);
+                viewer.Close();
+            }
+            finally
+            {
+                form.Close();
+                Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree(key, false);
+            }
+        }
     }
 }

@@ -47,10 +47,16 @@ Public Class SamplesExplorerMainTests
             Assert.NotNull(radar)
             Assert.Same(main, radar.MdiParent)
 
-            ' Selecting it again brings the open window forward instead of opening a second one.
+            ' Selecting it again brings the open window forward (its tab selected) instead of opening a second one.
             nodes.GetNodeByKey("AreaChart").Selected = True
+            Application.DoEvents()
+            Dim client = main.Controls.OfType(Of MdiClient)().Single()
+            Assert.NotSame(radar, client.Controls(0))
             nodes.GetNodeByKey("RadarChart").Selected = True
+            Application.DoEvents()
             Assert.Equal(1, main.MdiChildren.OfType(Of Radar)().Count())
+            Assert.Same(radar, main.ActiveMdiChild)
+            Assert.Same(radar, client.Controls(0))
         Finally
             Close(main)
         End Try

@@ -136,6 +136,48 @@ Public Class MainFormTests
             End Sub)
     End Sub
 
+    ''' <summary>Presses the mouse on the control at the point, as a click does.</summary>
+    Private Shared Sub PressAt(control As Control, point As Point)
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, New Object() {New MouseEventArgs(MouseButtons.Left, 1, point.X, point.Y, 0)})
+    End Sub
+
+    <Fact>
+    Public Sub TreeButton_EditsInStockThroughTheNumberControl()
+        ShowDialogOf(Of UltraTreeRenderingControlHost)("btnUltraTree",
+            Sub(f)
+                Dim tree = Find(Of UltraTree)(f, "ultraTree1")
+                Assert.Equal(7, tree.Nodes.Count)
+                Dim spam = tree.Nodes(3).Cells("In Stock")
+                Assert.Equal(40, spam.Value)
+                ' Editing the cell (what a click does, CellClickAction EditCell) hosts the NumberControl; Up twice, then a click elsewhere.
+                Assert.True(CBool(GetType(UltraTree).GetMethod("BeginCellEdit", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tree, New Object() {spam})))
+                Dim number = Find(Of NumberControl)(f, "NumberControl1")
+                Assert.Same(tree, number.Parent)
+                DirectCast(number.Controls.Find("btnUp", True).Single(), Button).PerformClick()
+                DirectCast(number.Controls.Find("btnUp", True).Single(), Button).PerformClick()
+                PressAt(tree, New Point(tree.Nodes(0).Bounds.X + 5, tree.Nodes(0).Bounds.Y + 5))
+                Assert.Equal(42, spam.Value)
+                Assert.False(number.Visible)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EditingControlButton_KeepsATimeTypedIntoTheTimeField()
+        ShowDialogOf(Of EditingControlForm)("btnEditingControl",
+            Sub(f)
+                Dim grid = Find(Of UltraGrid)(f, "ultraGrid1")
+                Dim cell = grid.Rows(0).Cells("Next Appointment")
+                Dim day = DirectCast(cell.Value, Date).Date
+                Dim rect = Bounds(grid, "GetCellRect", cell)
+                PressAt(grid, New Point(rect.X + 5, rect.Y + 5))
+                Dim time = Find(Of Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit)(f, "umeTime")
+                time.Text = "143000"
+                Dim other = Bounds(grid, "GetCellRect", grid.Rows(2).Cells("Name"))
+                PressAt(grid, New Point(other.X + 5, other.Y + 5))
+                Assert.Equal(day.AddHours(14).AddMinutes(30), cell.Value)
+            End Sub)
+    End Sub
+
 End Class
 
 Public Class HostedControlsTests

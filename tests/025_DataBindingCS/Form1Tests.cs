@@ -82,6 +82,17 @@ namespace DataBindingCS.Tests
         }
 
         [Fact]
+        public void ActivatingALateAppointmentRow_ScrollsTheDayViewToItsTime()
+        {
+            UltraGridRow row = this.Appointments.Rows.Cast<UltraGridRow>().First(r => r.Cells["Recurrence"].Value == DBNull.Value && ((DateTime)r.Cells["StartDateTime"].Value).Hour >= 22);
+            this.Appointments.ActiveRow = row;
+
+            DateTime start = (DateTime)row.Cells["StartDateTime"].Value;
+            TimeSpan top = this.Field<UltraDayView>("ultraDayView1").FirstVisibleTimeSlot.StartTime.TimeOfDay;
+            Assert.InRange(top, TimeSpan.FromHours(7.5), start.TimeOfDay);
+        }
+
+        [Fact]
         public void GridLayouts_OfferTemplateRowsAndTheOwnersDropDown()
         {
             Assert.Equal(AllowAddNew.TemplateOnBottom, this.Appointments.DisplayLayout.Override.AllowAddNew);
@@ -132,6 +143,36 @@ namespace DataBindingCS.Tests
             Assert.Equal(201, table.Rows.Count);
             Assert.Equal("Meeting", table.Rows[200]["Subject"]);
             Assert.Equal("Meeting", this.Calendar.Appointments[200].Subject);
+        }
+
+        [Fact]
+        public void TabFromADescriptionIntoTheAllDayEventBox_LeavesItUnticked()
+        {
+            UltraGridRow row = this.Appointments.Rows[1];
+            this.Appointments.ActiveCell = row.Cells["Description"];
+            this.Appointments.PerformAction(UltraGridAction.EnterEditMode);
+            TextBox box = this.Appointments.Controls.OfType<TextBox>().Single();
+            typeof(Control).GetMethod("OnKeyDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(box, new object[] { new KeyEventArgs(Keys.Tab) });
+
+            Assert.Same(row.Cells["AllDayEvent"], this.Appointments.ActiveCell);
+            Assert.Equal(false, row.Cells["AllDayEvent"].Value);
+        }
+
+        [Fact]
+        public void DownRightAfterEnterInANewAppointment_CommitsItAndGoesToTheAddRow()
+        {
+            DataTable table = this.Field<DataSet>("scheduleData").Tables["Appointments"];
+            this.Appointments.ActiveCell = this.Appointments.Rows.TemplateAddRow.Cells["Subject"];
+            this.Appointments.PerformAction(UltraGridAction.EnterEditMode);
+            TextBox box = this.Appointments.Controls.OfType<TextBox>().Single();
+            box.Text = "Meeting A";
+            MethodInfo onKeyDown = typeof(Control).GetMethod("OnKeyDown", BindingFlags.Instance | BindingFlags.NonPublic);
+            onKeyDown.Invoke(box, new object[] { new KeyEventArgs(Keys.Enter) });
+            onKeyDown.Invoke(this.Appointments, new object[] { new KeyEventArgs(Keys.Down) });
+
+            Assert.Same(this.Appointments.Rows.TemplateAddRow, this.Appointments.ActiveRow);
+            Assert.Equal(201, this.Appointments.Rows.Count);
+            Assert.Equal("Meeting A", table.Rows[200]["Subject"]);
         }
 
         [Fact]

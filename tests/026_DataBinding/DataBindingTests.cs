@@ -154,6 +154,60 @@ namespace DataBinding.Tests
         }
 
         [Fact]
+        public void ActivatingALateAppointmentRow_ScrollsTheDayViewToItsTime()
+        {
+            UltraGridRow row = this.Appointments.Rows.Cast<UltraGridRow>().First(r => r.Cells["Recurrence"].Value == DBNull.Value && ((DateTime)r.Cells["StartDateTime"].Value).Hour >= 22);
+            this.Appointments.ActiveRow = row;
+
+            DateTime start = (DateTime)row.Cells["StartDateTime"].Value;
+            TimeSpan top = this.Field<UltraDayView>("ultraDayView1").FirstVisibleTimeSlot.StartTime.TimeOfDay;
+            Assert.InRange(top, TimeSpan.FromHours(7.5), start.TimeOfDay);
+        }
+
+        [Fact]
+        public void UntickingAnOwnersVisibleBox_RedrawsTheDayViewAtOnce()
+        {
+            UltraDayView dayView = this.Field<UltraDayView>("ultraDayView1");
+            Application.DoEvents();
+            bool painted = false;
+            dayView.Paint += (sender, e) => painted = true;
+            UltraGridRow row = this.Owners.Rows[2];
+            this.Owners.ActiveRow = row;
+            row.Cells["Visible"].Value = false;
+            Raise(this.Owners, "CellChange", new CellEventArgs(row.Cells["Visible"]));
+            Application.DoEvents();
+            Assert.True(painted);
+        }
+
+        [Fact]
+        public void ClickingAnOwnerKeyCell_OpensTheOwnersList_AndTakesThePickedOwner()
+        {
+            UltraGridCell cell = this.Appointments.Rows[5].Cells["OwnerKey"];
+            this.Appointments.ActiveCell = cell;
+            this.Appointments.PerformAction(UltraGridAction.EnterEditMode);
+            ComboBox list = this.Appointments.Controls.OfType<ComboBox>().Single();
+            Assert.Equal(26, list.Items.Count);
+
+            list.SelectedIndex = 2;
+            typeof(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(list, new object[] { EventArgs.Empty });
+            this.Appointments.PerformAction(UltraGridAction.ExitEditMode);
+            Assert.Equal("Chris", cell.Value);
+        }
+
+        [Fact]
+        public void ScrollingTheAppointments_KeepsTheHeadersAndTheAddRowInView()
+        {
+            Rectangle header = this.Appointments.DisplayLayout.Bands[0].Columns["Subject"].Header.GetUIElement().Rect;
+            Rectangle addRow = this.Appointments.Rows.TemplateAddRow.GetUIElement().Rect;
+            Rectangle first = this.Appointments.Rows[0].GetUIElement().Rect;
+            typeof(Control).GetMethod("OnMouseWheel", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.Appointments, new object[] { new MouseEventArgs(MouseButtons.None, 0, 50, 100, -120) });
+
+            Assert.Equal(first.Y, this.Appointments.Rows[3].GetUIElement().Rect.Y);
+            Assert.Equal(header, this.Appointments.DisplayLayout.Bands[0].Columns["Subject"].Header.GetUIElement().Rect);
+            Assert.Equal(addRow, this.Appointments.Rows.TemplateAddRow.GetUIElement().Rect);
+        }
+
+        [Fact]
         public void AnOwnerRowWithATakenKey_IsReportedInAMessage()
         {
             string message = null;

@@ -175,6 +175,27 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub AddHolidayAndAddNote_ShowOnTheDayAtOnce()
+        Dim p = CellPoint(2, 3)
+        RightClick(p.X, p.Y)
+        Application.DoEvents()
+        Dim painted = 0
+        AddHandler Calendar.Paint, Sub(s, e) painted += 1
+
+        form.mnuAddHoliday.PerformClick()
+        Application.DoEvents()
+        Assert.True(painted > 0)
+        painted = 0
+        form.mnuAddNote.PerformClick()
+        Application.DoEvents()
+        Assert.True(painted > 0)
+
+        Dim line1 = CellPoint(2, 3, 1), line2 = CellPoint(2, 3, 2)
+        Assert.Same(Calendar.CalendarInfo.Holidays.Single(), Calendar.GetHolidayFromPoint(line1.X, line1.Y))
+        Assert.Same(Calendar.CalendarInfo.Notes.Single(), Calendar.GetNoteFromPoint(line2.X, line2.Y))
+    End Sub
+
+    <Fact>
     Public Sub RightClickOnAnActivity_EditsThatActivitysAppearance()
         Dim day = DateAt(1, 2)
         Dim appointment = Calendar.CalendarInfo.Appointments.Add(day.AddHours(9), "Dentist")

@@ -25,6 +25,16 @@ Public Class DataBindingTests
     End Sub
 
     <Fact>
+    Public Sub ActivatingALateAppointmentRow_ScrollsTheDayViewToItsTime()
+        Run(Sub(form, appointments, owners, calendar)
+                Dim row = appointments.Rows.Cast(Of UltraGridRow)().First(Function(r) r.Cells("Recurrence").Value Is DBNull.Value AndAlso CDate(r.Cells("StartDateTime").Value).Hour >= 22)
+                appointments.ActiveRow = row
+                Dim start = CDate(row.Cells("StartDateTime").Value)
+                Assert.InRange(Field(Of UltraDayView)(form, "ultraDayView1").FirstVisibleTimeSlot.StartTime.TimeOfDay, TimeSpan.FromHours(7.5), start.TimeOfDay)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ChangingAnOwnersVisibleCell_ShowsOrHidesTheOwner()
         Run(Sub(form, appointments, owners, calendar)
                 Dim row As UltraGridRow = owners.Rows(4)
@@ -33,6 +43,15 @@ Public Class DataBindingTests
                 visible.Value = False
                 Handle(form, "OwnersGrid_CellChange", owners, New CellEventArgs(visible))
                 Assert.False(calendar.Owners(row.Cells("Key").Value.ToString()).Visible)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClickingAnOwnerKeyCell_OpensTheOwnersList()
+        Run(Sub(form, appointments, owners, calendar)
+                appointments.ActiveCell = appointments.Rows(5).Cells("OwnerKey")
+                appointments.PerformAction(UltraGridAction.EnterEditMode)
+                Assert.Equal(owners.Rows.Count, appointments.Controls.OfType(Of ComboBox)().Single().Items.Count)
             End Sub)
     End Sub
 

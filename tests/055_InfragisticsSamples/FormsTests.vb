@@ -35,6 +35,55 @@ Public Class FormsTests
     End Sub
 
     <Fact>
+    Public Sub RtfDocument_SelectingText_ShowsItsFontAndSizeAndBoldInTheTools()
+        Dim main As New MainForm()
+        Try
+            main.Show()
+            Dim doc As Form = CType(Activator.CreateInstance(PartType("RTFDocumentForm")), Form)
+            doc.MdiParent = main
+            doc.Show()
+            Application.DoEvents()
+            Dim box As RichTextBox = Field(Of RichTextBox)(doc, "richTextBox1")
+            box.Text = "plain bold"
+            box.Select(6, 4)
+            box.SelectionFont = New Font("DejaVu Serif", 12, FontStyle.Bold)
+            ' Four characters selected, then moved onto "bold" (Mono raises SelectionChanged as the start moves).
+            box.Select(0, 4)
+            box.SelectionStart = 6
+            Dim manager As UltraToolbarsManager = Field(Of UltraToolbarsManager)(doc, "ultraToolbarsManager1")
+            Assert.Equal("DejaVu Serif", CType(manager.Tools("Font"), FontListTool).Text)
+            Assert.Equal("12", CType(manager.Tools("Font Size"), ComboBoxTool).Text)
+            Assert.True(CType(manager.Tools("Bold"), StateButtonTool).Checked)
+            ' The size box on the toolbar shows it too.
+            Dim shown = CType(manager.Tools("Font Size").GetType().GetProperty("ShownItem", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(manager.Tools("Font Size")), ToolStripComboBox)
+            Assert.Equal("12", shown.Text)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RtfDocument_RightClickingTheText_LeavesTheDocumentOpen()
+        Dim main As New MainForm()
+        Try
+            main.Show()
+            Dim doc As Form = CType(Activator.CreateInstance(PartType("RTFDocumentForm")), Form)
+            doc.MdiParent = main
+            doc.Show()
+            Application.DoEvents()
+            Dim box As RichTextBox = Field(Of RichTextBox)(doc, "richTextBox1")
+            box.Text = "Helo wrld"
+            ' The form names a spelling menu its toolbars don't have: no menu shows, and the document stays.
+            box.ContextMenuStrip.Show(box, New Point(10, 5))
+            Application.DoEvents()
+            Assert.False(box.ContextMenuStrip.Visible)
+            Assert.True(doc.Visible)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub RtfDocument_BoldToolFormatsTheSelection_AndSaveFillsTheMainFormsRecentList()
         Dim file As String = Path.Combine(Path.GetTempPath(), "ht055-saved.rtf")
         IO.File.Delete(file)

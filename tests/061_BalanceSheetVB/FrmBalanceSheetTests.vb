@@ -142,4 +142,37 @@ Public Class FrmBalanceSheetTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub TextThatIsNoAmountInAPaymentCell_ShowsTheGridsMessage_AndKeepsThePayment()
+        Dim form As New frmBalanceSheet()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = form.ugBalanceSheet
+            Dim payment = grid.Rows(0).Cells("Payment")
+            grid.ActiveCell = payment
+            grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+            grid.Controls.OfType(Of TextBox)().Single().Text = "abc"
+
+            Dim message As String = Nothing
+            Dim answer As EventHandler = Sub(s, e)
+                                             Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                                             If box Is Nothing OrElse Not box.Visible Then Return
+                                             message = CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box))
+                                             box.Close()
+                                         End Sub
+            AddHandler Application.Idle, answer
+            Try
+                grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
+            Finally
+                RemoveHandler Application.Idle, answer
+            End Try
+
+            Assert.StartsWith("The value could not be saved: 'abc'", message)
+            Assert.Equal(205D, CDec(payment.Value))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -177,6 +177,20 @@ Public Class MainDialogTests
     End Sub
 
     <Fact>
+    Public Sub CurrencyEditor_CalculatorDividingByZero_ShowsTheErrorAndKeepsTheAmount()
+        Dim editor = dialog.ultraCurrencyEditor1
+        editor.Value = 7D
+        Dim calculatorButton = editor.ButtonsRight.OfType(Of DropDownEditorButton)().Single()
+        calculatorButton.DropDown()
+        Dim press = Sub(key As String) Raise(dialog.ultraCalculator1.Controls.OfType(Of Button)().Single(Function(b) b.Text = key), "OnClick", EventArgs.Empty)
+        press("/")
+        press("0")
+        press("=")
+        Assert.Equal("Cannot divide by zero", editor.Text)
+        Assert.Equal(7D, editor.Value)
+    End Sub
+
+    <Fact>
     Public Sub FolderEditor_TreeOpensOnTheTypedFolder_AndEnterTakesTheSelectedOne()
         Dim editor = dialog.ultraTextEditor3
         Dim tree = Me.Tree()

@@ -105,6 +105,36 @@ Public Class Form1Tests
         End Using
     End Sub
 
+    ' The control as it paints itself.
+    Private Shared Function Pixels(control As Control) As Integer()
+        Using bitmap As New Bitmap(control.Width, control.Height)
+            control.DrawToBitmap(bitmap, New Rectangle(Point.Empty, control.Size))
+            Return Enumerable.Range(0, bitmap.Width * bitmap.Height).Select(Function(i) bitmap.GetPixel(i Mod bitmap.Width, i \ bitmap.Width).ToArgb()).ToArray()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub StyleCombos_DrawEachChoiceDifferently()
+        Using form As New Form1()
+            form.Show()
+            Application.DoEvents()
+            ' The view style combo starts at its Office 2010 look (the number 6 the form sets).
+            Assert.Equal(ScrollBarViewStyle.Office2010, form.cmbViewStyle.Value)
+            Dim before = Pixels(form.UltraScrollBar1)
+            form.cmbViewStyle.Value = ScrollBarViewStyle.Office2007
+            Assert.NotEqual(before, Pixels(form.UltraScrollBar1))
+            before = Pixels(form.UltraCalculatorDropDown1)
+            form.cmbDisplayStyle.Value = EmbeddableElementDisplayStyle.OfficeXP
+            Assert.NotEqual(before, Pixels(form.UltraCalculatorDropDown1))
+            before = Pixels(form.UltraButton1)
+            form.cmbButtonStyle.Value = UIElementButtonStyle.Popup
+            Assert.NotEqual(before, Pixels(form.UltraButton1))
+            before = Pixels(form.UltraTree1)
+            form.cmbScrollBarLook.Value = ScrollBarViewStyle.Standard
+            Assert.NotEqual(before, Pixels(form.UltraTree1))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ToolbarStyleCombo_ShowsTheStylesColoursOnTheRibbon()
         Using form As New Form1()

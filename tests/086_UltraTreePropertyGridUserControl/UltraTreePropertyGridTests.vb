@@ -105,6 +105,22 @@ Public Class UltraTreePropertyGridTests
     End Sub
 
     <Fact>
+    Public Sub TheTreesProperties_ComeSorted_InBothViews()
+        grid.SelectedObject = New UltraTree()
+        Dim tree = grid.ultraTree1
+        Dim sorted = Function(texts As String()) texts.OrderBy(Function(s) s, StringComparer.CurrentCulture).ToArray()
+        ClickTool("Categorized")
+        Assert.True(tree.Nodes.Count > 3)
+        Assert.Equal(sorted(Texts(tree.Nodes)), Texts(tree.Nodes))
+        For Each category As UltraTreeNode In tree.Nodes
+            Assert.Equal(sorted(Texts(category.Nodes)), Texts(category.Nodes))
+        Next
+        ClickTool("Alphabetic")
+        Assert.True(tree.Nodes.Count > 20)
+        Assert.Equal(sorted(Texts(tree.Nodes)), Texts(tree.Nodes))
+    End Sub
+
+    <Fact>
     Public Sub SelectingAPropertyNode_ShowsItsNameAndDescription_ButACategoryNodeDoesNot()
         grid.SelectedObject = New Car()
         ClickTool("Categorized")

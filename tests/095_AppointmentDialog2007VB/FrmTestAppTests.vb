@@ -39,6 +39,27 @@ Public Class FrmTestAppTests
     End Sub
 
     <Fact>
+    Public Sub TypingAnEndTimeBeforeTheStart_MovesTheEndDateOneDay()
+        Dim app As New frmTestApp()
+        Try
+            app.Show()
+            app.ultraCalendarInfo1.DisplayAppointmentDialog(app.ultraCalendarInfo1.Appointments(0))
+            Dim dialog = Application.OpenForms.OfType(Of AppointmentDialog2007_CS.AppointmentDialog2007)().Single()
+            Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+            Dim endTime = DirectCast(GetType(AppointmentDialog2007_CS.AppointmentDialog2007).GetField("cboEndTime", flags).GetValue(dialog), Control)
+            Dim endDate = DirectCast(GetType(AppointmentDialog2007_CS.AppointmentDialog2007).GetField("dtpEndTime", flags).GetValue(dialog), UltraCalendarCombo)
+            ' "8:00" typed key by key over the 10:00 end of the 09:00 appointment.
+            For Each typed In {"8", "8:", "8:0", "8:00"}
+                endTime.Text = typed
+            Next
+            Assert.Equal(Date.Today.AddDays(1), CDate(endDate.Value).Date)
+            dialog.Dispose()
+        Finally
+            app.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FormatTimeSpan_UsesTheLargestWholeUnit()
         Dim culture = Thread.CurrentThread.CurrentCulture
         Thread.CurrentThread.CurrentCulture = CultureInfo.InvariantCulture

@@ -24,7 +24,7 @@ Public Class TabControlsFormTests
     End Sub
 
     ' "Tab" drives UltraTabControl1, "TabStrip" drives UltraTabStripControl1: each has its own handlers.
-    Private Shared Function Target(form As TabControlsForm, which As String) As UltraTabControl
+    Private Shared Function Target(form As TabControlsForm, which As String) As UltraTabControlBase
         Return If(which = "Tab", form.UltraTabControl1, form.UltraTabStripControl1)
     End Function
 
@@ -99,7 +99,7 @@ Public Class TabControlsFormTests
     End Sub
 
     ' A left click on the tab control at the point (its tab row, buttons or note-page ears).
-    Private Shared Sub ClickAt(tabs As UltraTabControl, x As Integer, y As Integer)
+    Private Shared Sub ClickAt(tabs As UltraTabControlBase, x As Integer, y As Integer)
         GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tabs, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
     End Sub
 
@@ -141,7 +141,7 @@ Public Class TabControlsFormTests
                 Member(Of UltraCheckEditor)(form, "ultraCheckEditor_" & which & "_ShowListButton").Checked = True
                 Dim tabs = Target(form, which)
                 ClickAt(tabs, tabs.Width - 8, 10)
-                Dim menu = DirectCast(GetType(UltraTabControl).GetField("tabListMenu", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tabs), ContextMenuStrip)
+                Dim menu = DirectCast(GetType(UltraTabControlBase).GetField("tabListMenu", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tabs), ContextMenuStrip)
                 Assert.Equal(tabs.Tabs.Count, menu.Items.Count)
                 menu.Items(5).PerformClick()
                 menu.Close()
@@ -160,6 +160,26 @@ Public Class TabControlsFormTests
                 Assert.Equal(1, tabs.SelectedTab.Index)
                 ClickAt(tabs, 5, 5)
                 Assert.Equal(0, tabs.SelectedTab.Index)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DraggingTheThumb_ScrollsTheTabRow_AndAPressBesideItPagesBack()
+        Run(Sub(form)
+                Member(Of UltraComboEditor)(form, "ultraComboEditor_Tab_ScrollButtons").SelectedIndex = 5
+                Dim tabs = form.UltraTabControl1
+                ' The thumb's 60 px track ends the row; the thumb starts at its left end and is dragged to the right end.
+                Dim track = tabs.Width - 60
+                For Each [step] In {"OnMouseDown", "OnMouseMove", "OnMouseUp"}
+                    Dim x = If([step] = "OnMouseDown", track + 3, tabs.Width + 40)
+                    GetType(Control).GetMethod([step], BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tabs, {New MouseEventArgs(MouseButtons.Left, 1, x, 10, 0)})
+                Next
+                ClickAt(tabs, 5, 10)
+                Dim first = tabs.SelectedTab.Index
+                Assert.True(first > 1)
+                ClickAt(tabs, track + 1, 10)
+                ClickAt(tabs, 5, 10)
+                Assert.True(tabs.SelectedTab.Index < first)
             End Sub)
     End Sub
 

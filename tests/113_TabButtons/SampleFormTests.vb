@@ -13,7 +13,7 @@ Public Class SampleFormTests
 
     ' A click on the tab control's new tab button.
     Private Shared Sub ClickNewTabButton(tabs As UltraTabControl)
-        Dim button = DirectCast(GetType(UltraTabControl).GetProperty("NewTabButtonRectangle", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tabs), Rectangle)
+        Dim button = DirectCast(GetType(UltraTabControlBase).GetProperty("NewTabButtonRectangle", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(tabs), Rectangle)
         Dim args As New MouseEventArgs(MouseButtons.Left, 1, button.X + button.Width \ 2, button.Y + button.Height \ 2, 0)
         GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tabs, New Object() {args})
     End Sub

@@ -19,7 +19,7 @@ namespace TabButtons.Tests
         // A click on the tab control's new tab button.
         private static void ClickNewTabButton(UltraTabControl tabs)
         {
-            Rectangle button = (Rectangle)typeof(UltraTabControl).GetProperty("NewTabButtonRectangle", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(tabs);
+            Rectangle button = (Rectangle)typeof(UltraTabControlBase).GetProperty("NewTabButtonRectangle", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(tabs);
             Point middle = new Point(button.X + button.Width / 2, button.Y + button.Height / 2);
             typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(tabs, new object[] { new MouseEventArgs(MouseButtons.Left, 1, middle.X, middle.Y, 0) });
         }

@@ -79,6 +79,26 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub OptionSetColumn_AClickOnAnOptionButtonPicksItsValue()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
+            Dim cell = grid.Rows(0).Cells("OptionSet")
+            Assert.Equal(False, cell.Value)
+            ' The cell shows the option set's items side by side: Yes first, at the cell's left.
+            Dim bounds = cell.GetUIElement(Nothing, Nothing).Rect
+            Dim press As New MouseEventArgs(MouseButtons.Left, 1, bounds.X + 8, bounds.Y + bounds.Height \ 2, 0)
+            GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, New Object() {press})
+            Assert.Equal(True, cell.Value)
+            Assert.Equal(True, form.TypesTable.Rows(0)("OptionSet"))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PreventTyping_DateCellIsPickedFromADatePicker()
         Dim form As New Form1()
         Try

@@ -180,4 +180,34 @@ Public Class Form1Tests
         End Try
     End Sub
 
+    ' The control as it paints itself.
+    Private Shared Function Pixels(control As Control) As Integer()
+        Using bitmap As New Bitmap(control.Width, control.Height)
+            control.DrawToBitmap(bitmap, New Rectangle(Point.Empty, control.Size))
+            Return Enumerable.Range(0, bitmap.Width * bitmap.Height).Select(Function(i) bitmap.GetPixel(i Mod bitmap.Width, i \ bitmap.Width).ToArgb()).ToArray()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub DisplayStyleAndSupportThemes_ChangeHowTheEditorsAndTheGridAreDrawn()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim combo = Find(Of ComboBox)(form, "cboDisplayStyle")
+            ' The styles 1, 2, 3 and 5 the form lists, by name.
+            Assert.Equal({"Standard", "Office2000", "OfficeXP", "VisualStudio2005"}, combo.Items.Cast(Of Object)().Select(Function(item) item.ToString()))
+            Dim calculator = Find(Of UltraCalculatorDropDown)(form, "ultraCalculatorDropDown1")
+            Dim before = Pixels(calculator)
+            combo.SelectedIndex = 3
+            Assert.NotEqual(before, Pixels(calculator))
+            Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
+            before = Pixels(grid)
+            Find(Of CheckBox)(form, "chkSupportThemes").Checked = True
+            Assert.NotEqual(before, Pixels(grid))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -40,6 +40,7 @@ Public Class DoctorPanelTests
             Dim panel = form.Controls.OfType(Of FlowLayoutPanel)().Single().Controls.OfType(Of DoctorPanel)().First()
             Dim dayView = Find(Of UltraDayView)(panel, "dvSchedule")
             Assert.Equal(nextDay, dayView.CalendarInfo.ActiveDay.Date)
+            Assert.Equal(nextDay, dayView.VisibleDays.Cast(Of VisibleDay)().Single().Date)
             Assert.Equal(form.Data.Doctors(0).MedicalAppointments.Count, dayView.CalendarInfo.Appointments.Count)
             Assert.Equal(nextDay.Add(Doctor.WorkDayStart), dayView.CalendarInfo.Appointments(0).StartDateTime)
         End Using

@@ -65,4 +65,37 @@ Public Class SamplesFormTests
         End Try
     End Sub
 
+    Private Shared Function Snapshot(palette As UltraColorPalette) As String
+        Using bitmap As New Drawing.Bitmap(palette.Width, palette.Height)
+            palette.DrawToBitmap(bitmap, New Drawing.Rectangle(Drawing.Point.Empty, bitmap.Size))
+            Dim text As New Text.StringBuilder()
+            For y = 0 To bitmap.Height - 1 Step 3
+                For x = 0 To Math.Min(bitmap.Width, 260) - 1 Step 3
+                    text.Append(bitmap.GetPixel(x, y).ToArgb())
+                Next
+            Next
+            Return text.ToString()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub ViewStyleAndOptions_ChangeHowThePaletteIsDrawn()
+        Dim form As New SamplesForm()
+        Try
+            form.Show()
+            Dim palette = Find(Of UltraColorPalette)(form, "ultraColorPalette1")
+            Dim standard = Snapshot(palette)
+            Find(Of UltraComboEditor)(form, "uceViewStyle").SelectedIndex = 2
+            Dim compact = Snapshot(palette)
+            Assert.NotEqual(standard, compact)
+            Find(Of UltraCheckEditor)(form, "chkAllowAlpha").Checked = False
+            Dim noAlpha = Snapshot(palette)
+            Assert.NotEqual(compact, noAlpha)
+            Find(Of UltraCheckEditor)(form, "chkShowSecondaryColor").Checked = True
+            Assert.NotEqual(noAlpha, Snapshot(palette))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -102,4 +102,28 @@ Public Class NotesDataBindingTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ClickingANoteInTheWeekView_SelectsItsEmployeeRow()
+        Run(Sub(form, calendar, grid)
+                Member(Of UltraOptionSet)(form, "optOwners").Value = calendar.Owners("Fuller")
+                Dim week = Member(Of UltraWeekView)(form, "WeekView1")
+                Dim x = Enumerable.Range(0, week.ClientSize.Width \ 20).Select(Function(i) 5 + 20 * i).First(Function(px) week.GetDayFromPoint(px, 30).Date = DateTime.Today)
+                GetType(Control).GetMethod("OnMouseDown", Flags).Invoke(week, New Object() {New MouseEventArgs(MouseButtons.Left, 1, x, 40, 0)})
+                Assert.Equal(1, calendar.SelectedNotes.Count)
+                Assert.Equal("2", grid.ActiveRow.Cells("EmployeeID").Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EditingANotesCell_ShowsTheEditedNoteInTheWeekView()
+        Run(Sub(form, calendar, grid)
+                Member(Of UltraOptionSet)(form, "optOwners").Value = calendar.Owners("Fuller")
+                grid.Rows.Cast(Of UltraGridRow)().First(Function(r) r.Cells("LastName").Text = "Fuller").Cells("Notes").Value = "Edited note"
+                grid.UpdateData()
+                Dim note = NoteShownToday(Member(Of UltraWeekView)(form, "WeekView1"))
+                Assert.Equal("Edited note", note.Description)
+                Assert.Same(calendar.Owners("Fuller"), note.Owner)
+            End Sub)
+    End Sub
+
 End Class

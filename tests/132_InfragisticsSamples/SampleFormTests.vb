@@ -34,6 +34,22 @@ Public Class SampleFormTests
     End Sub
 
     <Fact>
+    Public Sub StartAndStopButtons_ShowFullWidthInTheirRows()
+        Dim form As New SampleForm()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim start = Find(Of UltraButton)(form, "btnStart")
+            Dim [stop] = Find(Of UltraButton)(form, "btnStop")
+            Assert.True(start.Width >= 200 AndAlso [stop].Width >= 200)
+            Assert.True([stop].Top >= start.Bottom)
+            Assert.True([stop].Bottom <= start.Parent.ClientSize.Height)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Start_ShiftsValuesKeepingTwentyFive_StopHaltsThem()
         Dim form As New SampleForm()
         Try

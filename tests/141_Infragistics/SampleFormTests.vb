@@ -73,6 +73,19 @@ Public Class SampleFormTests
     End Sub
 
     <Fact>
+    Public Sub ColourTrackBars_TakeAClickOnTheTrack()
+        Using form As New SampleForm()
+            form.Show()
+            Dim hue = F(Of UltraTrackBar)(form, "utbHue")
+            ' A press in the middle of the track moves the thumb there (the thumb starts at the left end).
+            Invoke(hue, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, hue.Width \ 2, hue.Height \ 2, 0))
+            Invoke(hue, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, hue.Width \ 2, hue.Height \ 2, 0))
+            Assert.InRange(hue.Value, 130, 230)
+            Assert.Equal("Hue = " & hue.Value, F(Of Control)(form, "lblHue").Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ScaleSteps_SnapToTens()
         Using form As New SampleForm()
             form.Show()

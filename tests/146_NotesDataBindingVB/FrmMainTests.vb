@@ -141,4 +141,38 @@ Public Class FrmMainTests
             End Sub)
     End Sub
 
+    ' The point of the first note line in today's cell of the week view.
+    Private Shared Function NotePointToday(week As UltraWeekView) As Drawing.Point
+        For x = 5 To week.ClientSize.Width Step 20
+            If week.GetDayFromPoint(x, 30).Date = DateTime.Today Then Return New Drawing.Point(x, 40)
+        Next
+        Return Drawing.Point.Empty
+    End Function
+
+    <Fact>
+    Public Sub ClickingANoteInTheWeekView_SelectsItsEmployeeRow()
+        Run(Sub(form)
+                form.optOwners.Value = form.ultraCalendarInfo1.Owners("Fuller")
+                Dim at = NotePointToday(form.ultraWeekView1)
+                GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form.ultraWeekView1, New Object() {New MouseEventArgs(MouseButtons.Left, 1, at.X, at.Y, 0)})
+                Assert.Equal(1, form.ultraCalendarInfo1.SelectedNotes.Count)
+                Assert.Equal("2", form.grdData.ActiveRow.Cells("EmployeeID").Value)
+                Assert.True(form.grdData.ActiveRow.Selected)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EditingANotesCell_ShowsTheEditedNoteInTheView()
+        Run(Sub(form)
+                Dim fuller = form.ultraCalendarInfo1.Owners("Fuller")
+                form.optOwners.Value = fuller
+                form.grdData.Rows(1).Cells("Notes").Value = "Edited note"
+                form.grdData.UpdateData()
+                Dim note = NoteShownToday(form.ultraWeekView1)
+                Assert.Equal("Edited note", note.Description)
+                Assert.Same(fuller, note.Owner)
+                Assert.Equal("Andrew Fuller", fuller.Name)
+            End Sub)
+    End Sub
+
 End Class

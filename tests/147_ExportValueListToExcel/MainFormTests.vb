@@ -99,4 +99,27 @@ Public Class MainFormTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub PickingDellFromTheComputerList_OrTypingToshiba_ChangesTheComputer()
+        Dim form As New MainForm()
+        Try
+            form.Show()
+            Dim grid = Find(Of UltraGrid)(form, "UltraGrid1")
+            grid.ActiveCell = grid.Rows(0).Cells("Computer")
+            grid.PerformAction(UltraGridAction.EnterEditMode)
+            Dim list = grid.Controls.OfType(Of ComboBox)().Single()
+            list.SelectedItem = list.Items.Cast(Of ValueListItem)().Single(Function(i) i.DisplayText = "DELL")
+            grid.PerformAction(UltraGridAction.ExitEditMode)
+            Assert.Equal("DELL", DirectCast(grid.Rows(0).ListObject, TestDataItem).Computer)
+
+            grid.ActiveCell = grid.Rows(2).Cells("Computer")
+            grid.PerformAction(UltraGridAction.EnterEditMode)
+            grid.Controls.OfType(Of ComboBox)().Single().Text = "Toshiba"
+            grid.PerformAction(UltraGridAction.ExitEditMode)
+            Assert.Equal("Toshiba", DirectCast(grid.Rows(2).ListObject, TestDataItem).Computer)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

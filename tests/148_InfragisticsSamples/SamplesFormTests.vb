@@ -52,6 +52,27 @@ Public Class SamplesFormTests
     End Sub
 
     <Fact>
+    Public Sub EditBandAndGroupHeader_EditBoxesLieOverTheirHeadersAboveTheColumns()
+        Dim form As New SamplesForm()
+        Try
+            form.Show()
+            Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
+            Dim band = grid.DisplayLayout.Bands(0)
+            Find(Of UltraButton)(form, "btnEditBandHeader").PerformClick()
+            ' The band header shows its band's key on a line of its own above the group headers.
+            Dim bandBox = HeaderEditBox(grid).Bounds
+            Assert.Equal(band.Key, HeaderEditBox(grid).Text)
+            Find(Of UltraButton)(form, "btnEditGroupHeader").PerformClick()
+            Dim groupBox = HeaderEditBox(grid).Bounds
+            Dim cost = band.Columns("Cost").Header.GetUIElement().Rect
+            Assert.True(bandBox.Top < groupBox.Top AndAlso groupBox.Top < cost.Top)
+            Assert.Equal(cost.Left, groupBox.Left)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub EditColumnHeader_NewCaptionShowsOnItsButton()
         Dim form As New SamplesForm()
         Try

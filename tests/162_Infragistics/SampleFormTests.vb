@@ -99,6 +99,17 @@ Public Class SampleFormTests
     End Sub
 
     <Fact>
+    Public Sub Calculator_DividingByZero_ShowsAnError()
+        Run(Sub(form, bar)
+                Dim calculator = bar.Groups(2).Container.Controls.OfType(Of Infragistics.Win.UltraWinEditors.UltraWinCalc.UltraCalculator)().Single()
+                For Each key In {"7", "/", "0", "="}
+                    GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(calculator.Controls.OfType(Of Button)().Single(Function(b) b.Text = key), New Object() {EventArgs.Empty})
+                Next
+                Assert.Equal("Cannot divide by zero", calculator.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ClickingAnItem_ShowsWhichItemWasClicked()
         Run(Sub(form, bar)
                 bar.SelectedGroup = bar.Groups(0)

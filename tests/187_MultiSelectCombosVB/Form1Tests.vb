@@ -42,6 +42,17 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub Combo_ANewListSeparatorJoinsTheCheckedItemsAtOnce()
+        Run(Sub(form)
+                Dim combo = Find(Of UltraCombo)(form, "ultraCombo")
+                Find(Of UltraButton)(form, "btnCheckAllCombo").PerformClick()
+                Find(Of UltraTextEditor)(form, "txtComboListSeparator").Value = ";"
+                Dim texts = combo.Rows.Cast(Of UltraGridRow)().Select(Function(r) r.Cells("Exclamation").Text).ToArray()
+                Assert.Equal(String.Join(";", texts), combo.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Combo_SettingsFollowTheOptionEditorsAndReset()
         Run(Sub(form)
                 Dim combo = Find(Of UltraCombo)(form, "ultraCombo")

@@ -59,6 +59,22 @@ Public Class SamplesFormTests
     End Sub
 
     <Fact>
+    Public Sub ThePeeksDetails_AreWideEnoughForTheirText()
+        Run(Sub(form, view)
+                ClickTile(form, view, 3)
+                Application.DoEvents()
+                Dim employee = DirectCast(form.UltraPeekPopup1.Content, EmployeeControl)
+                For Each name In {"lblTitle", "lblHireDate", "lblCity", "lblPostalCode", "lblPhone", "lblExtension"}
+                    Dim label = Find(Of UltraLabel)(employee, name)
+                    ' The text as drawn: in the label's appearance font.
+                    Using font As New Font(label.Font.FontFamily, label.Appearance.FontData.SizeInPoints)
+                        Assert.True(label.Width >= TextRenderer.MeasureText(label.Text, font).Width, name & ": " & label.Width & " wide for " & label.Text)
+                    End Using
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PeekLocationAndPositioning_AreUsedByTheNextPeek()
         Run(Sub(form, view)
                 Find(Of UltraComboEditor)(form, "cbePeekLocation").Value = PeekLocation.RightOfItem

@@ -46,9 +46,15 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub ChoosingMoreThanThereAre_LeavesTheLastResult()
+    Public Sub BadArguments_ShowTheFormulasErrors()
         Run(Sub(form)
                 form.textBox8.Text = "9"
+                Assert.Equal("#NUM!", form.label12.Text)
+                form.textBox1.Text = "-1"
+                Assert.Equal("#NUM!", form.label1.Text)
+                form.textBox9.Text = "abc"
+                Assert.Equal("#VALUE!", form.label18.Text)
+                form.textBox8.Text = "2"
                 Assert.Equal("10", form.label12.Text)
             End Sub)
     End Sub

@@ -43,6 +43,21 @@ namespace InfragisticsSamples197.Tests
             return Enumerable.Range(3, 8).Select(r => sheet.Rows[r].Cells[column].Value).ToArray();
         }
 
+        // The spreadsheet's drawing, a pixel in every few.
+        private static string Drawn(SampleForm form)
+        {
+            var spreadsheet = All(form).OfType<UltraSpreadsheet>().Single();
+            using (var bitmap = new System.Drawing.Bitmap(spreadsheet.Width, spreadsheet.Height))
+            {
+                spreadsheet.DrawToBitmap(bitmap, new System.Drawing.Rectangle(System.Drawing.Point.Empty, bitmap.Size));
+                var pixels = new System.Text.StringBuilder();
+                for (int y = 0; y < bitmap.Height; y += 2)
+                    for (int x = 0; x < bitmap.Width; x += 2)
+                        pixels.Append(bitmap.GetPixel(x, y).ToArgb());
+                return pixels.ToString();
+            }
+        }
+
         [Fact]
         public void Load_SortsTheTableByName_CaseSensitively()
         {
@@ -62,7 +77,10 @@ namespace InfragisticsSamples197.Tests
             Run((form, sheet) =>
             {
                 var combo = (UltraComboEditor)form.Controls.Find("cboSortColumn", true).Single();
+                string before = Drawn(form);
                 combo.SelectedIndex = 4;
+                // The spreadsheet shows the moved rows.
+                Assert.NotEqual(before, Drawn(form));
                 double[] salaries = Column(sheet, 5).Select(Convert.ToDouble).ToArray();
                 Assert.Equal(salaries.OrderBy(s => s).ToArray(), salaries);
                 // Whole rows move: the lowest salary is James Whitfield's.

@@ -97,6 +97,22 @@ Public Class LayoutManagersTests
     End Sub
 
     <Fact>
+    Public Sub GridBagExample_PutsTheLastNameRowBelowTheFirstNameRow()
+        Dim dialog As New GridBagLayoutExampleDialog()
+        Try
+            dialog.Show()
+            Application.DoEvents()
+            ' The labels and boxes set only their column: each takes the first free row of it.
+            Assert.True(dialog.ultraLabel2.Top >= dialog.ultraLabel1.Bottom)
+            Assert.True(dialog.ultraTextEditor2.Top >= dialog.ultraTextEditor1.Bottom)
+            Assert.Equal(dialog.ultraLabel2.Top, dialog.ultraTextEditor2.Top, 3.0)
+            Assert.True(dialog.ultraTextEditor2.Left >= dialog.ultraLabel2.Right)
+        Finally
+            dialog.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub GridBagAnchor_PutsEachButtonWhereItsAnchorPoints()
         Dim dialog As New GridBagLayoutAnchorDialog()
         Try

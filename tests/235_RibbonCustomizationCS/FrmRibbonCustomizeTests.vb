@@ -42,7 +42,7 @@ Public Class FrmRibbonCustomizeTests
     End Property
 
     ''' <summary>Shows the customization dialog as the ribbon does, and hands the dialog to the action once it is up (then closes it).</summary>
-    Private Function ShowDialog(inspect As Action(Of RibbonCustomizationDialog)) As DialogResult
+    Private Function ShowDialog(inspect As Action(Of RibbonCustomizationDialog), Optional type As RibbonCustomizationType = RibbonCustomizationType.Ribbon) As DialogResult
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
                                    Dim dialog = Application.OpenForms.OfType(Of RibbonCustomizationDialog)().FirstOrDefault()
@@ -54,7 +54,7 @@ Public Class FrmRibbonCustomizeTests
                                End Sub
         timer.Start()
         Try
-            Return Manager.Ribbon.RibbonCustomizationProvider.ShowCustomizationDialog(Manager, RibbonCustomizationType.Ribbon)
+            Return Manager.Ribbon.RibbonCustomizationProvider.ShowCustomizationDialog(Manager, type)
         Finally
             timer.Stop()
         End Try
@@ -122,10 +122,25 @@ Public Class FrmRibbonCustomizeTests
         Part(Of UltraCheckEditor)("chkAddCustomTab").Checked = False
         Part(Of UltraCheckEditor)("chkTabOrientation").Checked = True
         Dim dialogTabs As UltraTabControl = Nothing
-        ShowDialog(Sub(d) dialogTabs = d.TabControl)
+        Dim page As Rectangle
+        ShowDialog(Sub(d)
+                       dialogTabs = d.TabControl
+                       page = d.TabControl.SelectedTab.TabPage.Bounds
+                   End Sub)
         Assert.Equal(TabOrientation.LeftTop, dialogTabs.TabOrientation)
         Assert.Equal(TextOrientation.HorizontalWithFlow, dialogTabs.TextOrientation)
         Assert.Equal(2, dialogTabs.Tabs.Count)
+        ' The tabs run down the left: the page starts beside them, at the top.
+        Assert.True(page.Left > 50 AndAlso page.Top < 5)
+    End Sub
+
+    <Fact>
+    Public Sub RibbonCustomizationOff_LeavesOnlyTheQuickAccessToolbarPage()
+        Part(Of UltraCheckEditor)("chkAddCustomTab").Checked = False
+        Part(Of UltraCheckEditor)("chkAllowRibbonCustomization").Checked = False
+        Dim shown As String() = Nothing
+        Assert.Equal(DialogResult.OK, ShowDialog(Sub(d) shown = d.TabControl.Tabs.Where(Function(t) t.Visible).Select(Function(t) t.Key).ToArray(), RibbonCustomizationType.QuickAccessToolbar))
+        Assert.Equal({"quickAccessToolbar"}, shown)
     End Sub
 
     ''' <summary>The controls under the control, all levels.</summary>

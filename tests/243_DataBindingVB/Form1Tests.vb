@@ -26,6 +26,22 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub ActivatingALateAppointmentRow_ScrollsTheDayViewToItsTime()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim row = form.AppointmentGrid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().First(Function(r) r.Cells("Recurrence").Value Is DBNull.Value AndAlso CDate(r.Cells("StartDateTime").Value).Hour >= 22)
+            form.AppointmentGrid.ActiveRow = row
+
+            Dim start = CDate(row.Cells("StartDateTime").Value)
+            Assert.InRange(form.ultraDayView1.FirstVisibleTimeSlot.StartTime.TimeOfDay, TimeSpan.FromHours(7.5), start.TimeOfDay)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ActivatingAnAppointmentRow_SelectsItsAppointment_WithoutMovingTheGridBack()
         Dim form As New Form1()
         Try

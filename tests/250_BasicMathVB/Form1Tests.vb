@@ -60,12 +60,14 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub ABoxThatHoldsNoNumber_LeavesItsTotalAsItWas()
+    Public Sub ABoxThatHoldsNoNumber_ShowsTheValueErrorInItsTotal()
         Dim form As New Form1()
         Try
             form.Show()
             Type(form, "txtAddition", "1", "2", "3", "4")
             Box(form, "txtAddition2").Text = "two"
+            Assert.Equal("#VALUE!", Box(form, "txtAdditionTotal").Text)
+            Box(form, "txtAddition2").Text = "2"
             Assert.Equal("10", Box(form, "txtAdditionTotal").Text)
         Finally
             form.Close()

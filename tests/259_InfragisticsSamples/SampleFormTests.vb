@@ -48,6 +48,9 @@ Public Class SampleFormTests
             Dim touch = Field(Of UltraTouchProvider)(form, "ultraTouchProvider1")
             Dim button = Find(Of UltraButton)(form, "btnEasyTouch")
             Dim before = touch.Enabled
+            ' Touch starts on, and the caption names what the first click does.
+            Assert.True(before)
+            Assert.Equal("Disable Touch", button.Text)
             button.PerformClick()
             Assert.Equal(Not before, touch.Enabled)
             Assert.Equal(If(touch.Enabled, "Disable Touch", "Enable Touch"), button.Text)

@@ -102,4 +102,31 @@ Public Class FrmGradientsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ApplyDayAppearance_PaintsTheMonthAndWeekDaysWithTheGradient()
+        Dim form As New frmGradients()
+        Try
+            form.Show()
+            ChooseColor(form, form.cmdColor1, 250)
+            form.cboAppearance.Text = "DayAppearance"
+            form.cboBackGradientStyle.SelectedItem = GradientStyle.Vertical
+            form.cmdApply.PerformClick()
+            For Each view As Control In New Control() {form.UltraMonthViewSingle1, form.UltraWeekView1}
+                Using picture As New Bitmap(view.ClientSize.Width, view.ClientSize.Height)
+                    Using g = Graphics.FromImage(picture)
+                        GetType(Control).GetMethod("OnPaint", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(view, {New PaintEventArgs(g, view.ClientRectangle)})
+                    End Using
+                    ' The first day's cell: its colour at the top, DarkGray at the bottom.
+                    Dim x = view.ClientSize.Width \ 7 - 4
+                    Dim bottom = If(view Is form.UltraWeekView1, view.ClientSize.Height - 3, 20 + (view.ClientSize.Height - 20) \ 6 - 3)
+                    Dim top = picture.GetPixel(x, 22), low = picture.GetPixel(x, bottom)
+                    Assert.True(top.R > 200 AndAlso top.G < 60, top.ToString())
+                    Assert.True(Math.Abs(CInt(low.R) - Color.DarkGray.R) < 25 AndAlso Math.Abs(CInt(low.G) - Color.DarkGray.G) < 25, low.ToString())
+                End Using
+            Next
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -75,4 +75,24 @@ Public Class Form1Tests
         Assert.Equal([Enum].GetValues(GetType(UltraFormStyle)).GetValue(lastStyle), Settings.Style)
     End Sub
 
+    ' The control as it paints itself.
+    Private Shared Function Pixels(control As Control) As Integer()
+        Using bitmap As New Bitmap(control.Width, control.Height)
+            control.DrawToBitmap(bitmap, New Rectangle(Point.Empty, control.Size))
+            Return Enumerable.Range(0, bitmap.Width * bitmap.Height).Select(Function(i) bitmap.GetPixel(i Mod bitmap.Width, i \ bitmap.Width).ToArgb()).ToArray()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub StyleLists_ChangeHowTheCaptionIsDrawn()
+        Dim caption = form._Form1_UltraFormManager_Dock_Area_Top
+        Assert.True(caption.Height > 0 AndAlso caption.Width > 0)
+        Dim before = Pixels(caption)
+        form.cmbStyle.SelectedIndex = 2
+        Dim styled = Pixels(caption)
+        Assert.NotEqual(before, styled)
+        form.cmbFrmDisplayStyle.SelectedIndex = 1
+        Assert.NotEqual(styled, Pixels(caption))
+    End Sub
+
 End Class

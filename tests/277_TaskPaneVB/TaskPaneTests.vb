@@ -81,4 +81,31 @@ Public Class TaskPaneTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub TheLastLink_ScrolledIntoViewWithTheWheel_OpensTheVideoDialog()
+        Run(Sub(pane, group)
+                Dim bar = pane.explorerBar
+                Dim raise = Sub(name As String, e As MouseEventArgs) GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(bar, New Object() {e})
+                Assert.True(bar.Controls.OfType(Of VScrollBar)().Single().Visible)
+                For i = 1 To 10
+                    raise("OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 20, 100, -120))
+                Next
+                Dim dialogTitle As String = Nothing
+                Dim closer As New Timer() With {.Interval = 300}
+                AddHandler closer.Tick, Sub()
+                                            For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                                If open.Modal Then
+                                                    dialogTitle = open.Text
+                                                    open.Close()
+                                                End If
+                                            Next
+                                        End Sub
+                closer.Start()
+                ' The last link now lies at the bottom of the bar.
+                raise("OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 20, bar.ClientSize.Height - 12, 0))
+                closer.Stop()
+                Assert.Equal("Open a Video File", dialogTitle)
+            End Sub)
+    End Sub
+
 End Class

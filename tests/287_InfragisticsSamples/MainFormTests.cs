@@ -278,6 +278,33 @@ public class DocumentFormTests
 	}
 
 	[Fact]
+	public void FontSizeCombo_PickingASizeSetsTheSelectionsSize()
+	{
+		RTFDocumentForm doc = new RTFDocumentForm();
+		try
+		{
+			doc.Show();
+			RichTextBox box = doc.RichTextBox1;
+			box.Text = "size me";
+			box.Select(0, 4);
+			UltraToolbarsManager manager = (UltraToolbarsManager)doc.GetType().GetField("ultraToolbarsManager1", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(doc);
+			ComboBoxTool sizeTool = (ComboBoxTool)manager.Tools["Font Size"];
+			// The selection's size shows in the combo; picking 24 from its list gives the selection that size.
+			Assert.Equal(box.SelectionFont.Size.ToString(), sizeTool.Text);
+			Func<Control, System.Collections.Generic.IEnumerable<Control>> all = null;
+			all = c => new[] { c }.Concat(c.Controls.Cast<Control>().SelectMany(all));
+			ToolStripComboBox combo = all(doc).OfType<ToolStrip>().SelectMany(strip => strip.Items.OfType<ToolStripComboBox>()).First(item => item.Tag == sizeTool);
+			combo.SelectedIndex = combo.Items.IndexOf("24");
+			Assert.Equal(24f, box.SelectionFont.Size);
+			Assert.Equal("24", sizeTool.Text);
+		}
+		finally
+		{
+			doc.Close();
+		}
+	}
+
+	[Fact]
 	public void WhiteboardClear_BlanksTheCanvas()
 	{
 		WhiteBoardForm board = new WhiteBoardForm();

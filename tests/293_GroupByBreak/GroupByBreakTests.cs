@@ -41,12 +41,15 @@ namespace GroupByBreakTests
         }
 
         [Fact]
-        public void Load_BindsTheCountriesGroupedByName_AndSetsTheIndentations()
+        public void Load_BindsTheCountriesGroupedByTheirFirstCharacter_AndSetsTheIndentations()
         {
             UltraGrid grid = this.Find<UltraGrid>("ultraGrid1");
-            Assert.Equal(22, grid.Rows.Count);
+            // The load picks FirstCharacter in the combo, and the countries group by their first letter.
+            Assert.Equal("FirstCharacter", this.Find<UltraCombo>("cmbGroupByMode").Text);
+            Assert.Equal(GroupByMode.FirstCharacter, this.Band.SortedColumns[0].GroupByMode);
+            Assert.Equal(14, grid.Rows.Count);
             Assert.True(grid.Rows.IsGroupByRows);
-            Assert.Equal("CountryName : Argentina (1 item)", grid.Rows[0].Description);
+            Assert.Equal("CountryName : A (2 items)", grid.Rows[0].Description);
             Assert.True(grid.Rows.All(r => r.IsGroupByRow && r.Expanded));
             Assert.Equal("Buenos Aires", grid.Rows[0].GetChild(ChildRow.First).Cells["Capital"].Text);
             Assert.Equal("CountryName", this.Band.SortedColumns[0].Key);
@@ -92,7 +95,7 @@ namespace GroupByBreakTests
         {
             UltraGrid grid = this.Find<UltraGrid>("ultraGrid1");
             Drag(grid, new System.Drawing.Rectangle(10, BoxMiddle(grid) - 1, 2, 2), new System.Drawing.Point(11, BoxMiddle(grid)));
-            Assert.Equal("CountryName : United States (1 item)", grid.Rows[0].Description);
+            Assert.Equal("CountryName : U (2 items)", grid.Rows[0].Description);
             Rectangle line = grid.Rows[0].GetUIElement().Rect;
             Drag(grid, new Rectangle(line.X + 5, line.Y, 2, line.Height), new System.Drawing.Point(line.X + 6, line.Y + line.Height / 2));
             Assert.False(grid.Rows[0].Expanded);
@@ -123,9 +126,10 @@ namespace GroupByBreakTests
         public void ChoosingAMode_WithNothingSorted_ChangesNoColumn()
         {
             this.Band.SortedColumns.Clear();
+            GroupByMode before = this.Band.Columns["CountryName"].GroupByMode;
             UltraCombo combo = this.Find<UltraCombo>("cmbGroupByMode");
             combo.SelectedRow = combo.Rows.Single(row => (string)row.ListObject == "Year");
-            Assert.Equal(GroupByMode.Default, this.Band.Columns["CountryName"].GroupByMode);
+            Assert.Equal(before, this.Band.Columns["CountryName"].GroupByMode);
         }
 
         [Fact]
@@ -142,6 +146,46 @@ namespace GroupByBreakTests
             this.Find<UltraTrackBar>("IndentGroupByRowExpansion").Value = 8;
             Assert.Equal(8, this.Band.IndentationGroupByRowExpansionIndicator);
             Assert.Equal("Indent Expansion Indicators: 8", this.Find<UltraLabel>("lblIndentExpansion").Text);
+        }
+    
+        /// <summary>
+        /// The C# Sample Code button shows its image and opens the code viewer on the part's own GroupByBreak.cs (the samples folder
+        /// given as the installed one); the viewer's Copy to Clipboard lies inside its window and copies that code.
+        /// </summary>
+        [Fact]
+        public void SampleCodeButton_OpensTheViewerOnThePartsOwnFile_AndCopiesIt()
+        {
+            const string key = @"Infragistics\NetAdvantage\Net\Full\WinForms\CLR4x\Version20.2\SamplesDirectory";
+            string samples = System.IO.Path.GetFullPath(System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "Samples"));
+            using (Microsoft.Win32.RegistryKey k = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(key))
+                k.SetValue(null, samples);
+            Infragistics.Extension.CodeViewer viewer = null;
+            try
+            {
+                UltraButton cs = this.Find<UltraButton>("btnCSCode");
+                Bitmap image = (Bitmap)cs.Appearance.ImageBackground;
+                Assert.True(Enumerable.Range(0, image.Width).Any(x => image.GetPixel(x, image.Height / 2).A > 0));
+                cs.PerformClick();
+                viewer = Application.OpenForms.OfType<Infragistics.Extension.CodeViewer>().Single();
+                Application.DoEvents();
+                string[] lines = System.IO.File.ReadAllLines(System.IO.Path.Combine(samples, "..", "293_GroupByBreak", "src", "GroupByBreak.cs"));
+                Assert.Equal(lines.Length.ToString(), viewer.lblCodeCount.Text);
+                // The button lies inside the window, not under the code's browser.
+                Button copy = (Button)viewer.Controls.Find("btnCopyClipboard", true).Single();
+                Rectangle onScreen = copy.RectangleToScreen(copy.ClientRectangle);
+                Assert.True(viewer.RectangleToScreen(viewer.ClientRectangle).Contains(onScreen), onScreen.ToString());
+                WebBrowser browser = viewer.Controls.Find("MainPanel", true).Single().Controls[0].Controls.OfType<WebBrowser>().Single();
+                Assert.False(browser.RectangleToScreen(browser.ClientRectangle).IntersectsWith(onScreen));
+                Clipboard.Clear();
+                copy.PerformClick();
+                Assert.Equal(string.Join("\n", lines) + "\n", Clipboard.GetText().Replace("\r\n", "\n"));
+            }
+            finally
+            {
+                if (viewer != null)
+                    viewer.Close();
+                Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree(key, false);
+            }
         }
     }
 }

@@ -200,6 +200,38 @@ namespace InfragisticsWinUltraWinListViewS.Tests
         }
 
         [Fact]
+        public void RenamingToAnExistingName_SaysThatTheNameExists_AndKeepsBothFiles()
+        {
+            this.Show(DialogResult.Yes);
+            File.WriteAllText(Path.Combine(this.folder, "c.txt"), "c");
+            this.SelectTestFolder();
+            UltraListViewItem file = this.List.Items.Cast<UltraListViewItem>().Single(i => i.Text == "a.txt");
+            this.Call("PopulateListViewContextMenu", (object)file);
+            this.Field<IGContextMenu>("contextMenu1").MenuItems.Cast<MenuItem>().Single(m => m.Text == "Rename").PerformClick();
+
+            EditorWithText editor = new EditorWithText();
+            editor.Value = "c.txt";
+            ItemExitingEditModeEventArgs e = new ItemExitingEditModeEventArgs(file, editor, true);
+            string text = null;
+            EventHandler close = null;
+            close = (s, args) =>
+            {
+                Form box = Application.OpenForms.Cast<Form>().FirstOrDefault(f => f.GetType().Name == "MessageBoxForm");
+                if (box == null || !box.Visible)
+                    return;
+                Application.Idle -= close;
+                text = (string)box.GetType().GetField("msgbox_text", Instance).GetValue(box);
+                box.Close();
+            };
+            Application.Idle += close;
+            Raise(this.List, "OnItemExitingEditMode", e);
+            Application.Idle -= close;
+            Assert.Equal("Cannot rename to \"c.txt\": a file or folder with that name already exists here.", text);
+            Assert.Equal("hello", File.ReadAllText(Path.Combine(this.folder, "a.txt")));
+            Assert.Equal("c", File.ReadAllText(Path.Combine(this.folder, "c.txt")));
+        }
+
+        [Fact]
         public void DeleteMenu_IsOff_AndTheDeleteKeyDeletesNothing()
         {
             this.Show(DialogResult.Yes);

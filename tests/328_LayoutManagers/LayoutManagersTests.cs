@@ -34,6 +34,28 @@ namespace Layout_Managers.Tests
             }
         }
 
+        [Fact]
+        public void GridBagExample_PutsTheLastNameRowBelowTheFirstNameRow()
+        {
+            Form dialog = new GridBagLayoutExampleDialog();
+            try
+            {
+                dialog.Show();
+                Application.DoEvents();
+                // The labels and boxes set only their column: each takes the first free row of it.
+                Control label1 = Field<Control>(dialog, "ultraLabel1"), label2 = Field<Control>(dialog, "ultraLabel2");
+                Control box1 = Field<Control>(dialog, "ultraTextEditor1"), box2 = Field<Control>(dialog, "ultraTextEditor2");
+                Assert.True(label2.Top >= label1.Bottom);
+                Assert.True(box2.Top >= box1.Bottom);
+                Assert.InRange(box2.Top - label2.Top, -3, 3);
+                Assert.True(box2.Left >= label2.Right);
+            }
+            finally
+            {
+                dialog.Close();
+            }
+        }
+
         [Theory]
         [InlineData(typeof(FlowLayoutHorizontalDialog), "ultraFlowLayoutManagerHorizontal", "HorizontalAlignment")]
         [InlineData(typeof(FlowLayoutVerticalDialog), "ultraFlowLayoutManagerVertical", "VerticalAlignment")]

@@ -45,5 +45,24 @@ namespace LimitToList_CS.Tests
                 form.Close();
             }
         }
+
+        [Fact]
+        public void TextNotInTheList_GoesBackToTheLastItemAsTheFocusLeaves()
+        {
+            Form1 form = new Form1();
+            try
+            {
+                form.Show();
+                Application.DoEvents();
+                UltraComboEditor combo = Find<UltraComboEditor>(form, "ultraComboEditor1");
+                TypeAndLeave(form, "xyz");
+                Assert.Equal("North", combo.Text);
+                Assert.Equal("n", combo.Value);
+            }
+            finally
+            {
+                form.Close();
+            }
+        }
     }
 }

@@ -93,6 +93,41 @@ namespace LivePreview_CS.Tests
         }
 
         [Fact]
+        public void PickingASize_ThenFontColor_DropsTheColorsDown()
+        {
+            Form1 form = new Form1();
+            try
+            {
+                form.Show();
+                Field<RichTextBox>(form, "richTextBox1").Select(0, 6);
+                Application.DoEvents();
+                UltraToolbarsManager manager = Field<UltraToolbarsManager>(form, "ultraToolbarsManager1");
+                System.Func<string, ToolStripDropDownItem> shown = key => (ToolStripDropDownItem)manager.Tools[key].GetType().GetProperty("ShownItem", Instance).GetValue(manager.Tools[key]);
+                ToolStripDropDownItem sizes = shown("FontSize");
+                sizes.ShowDropDown();
+                Label twelve = ((ToolStripControlHost)sizes.DropDownItems.Cast<ToolStripItem>().Last()).Control.Controls.OfType<Label>().Single(l => l.Text == "12");
+                typeof(Control).GetMethod("OnClick", Instance).Invoke(twelve, new object[] { System.EventArgs.Empty });
+                // The new caption rebuilds the ribbon, disposing the old size button's drop-down.
+                for (int i = 0; i < 5; i++)
+                    Application.DoEvents();
+                Assert.True(sizes.DropDown.IsDisposed);
+                // Mono sends a click first to the strip that last took the keys; it must not be that disposed drop-down.
+                FieldInfo capture = typeof(Application).GetField("keyboard_capture", BindingFlags.Static | BindingFlags.NonPublic);
+                Control captured = capture == null ? null : capture.GetValue(null) as Control;
+                Assert.True(captured == null || !captured.IsDisposed);
+                ToolStripDropDownItem colors = shown("FontColor");
+                colors.ShowDropDown();
+                Assert.True(colors.DropDown.Visible);
+                Assert.Equal(((PopupGalleryTool)manager.Tools["FontColor"]).Items.Count, ((ToolStripControlHost)colors.DropDownItems[0]).Control.Controls.Count);
+                colors.DropDown.Close();
+            }
+            finally
+            {
+                form.Close();
+            }
+        }
+
+        [Fact]
         public void KeyTips_AltThenTheTabsAndTheToolsKeys_DropTheFontSizeGalleryDown()
         {
             Form1 form = new Form1();

@@ -79,6 +79,19 @@ namespace MultiSelectCombosCS.Tests
         }
 
         [Fact]
+        public void Combo_ANewListSeparatorJoinsTheCheckedItemsAtOnce()
+        {
+            Run(form =>
+            {
+                UltraCombo combo = Find<UltraCombo>(form, "ultraCombo");
+                Find<UltraButton>(form, "btnCheckAllCombo").PerformClick();
+                Find<UltraTextEditor>(form, "txtComboListSeparator").Value = ";";
+                string[] texts = combo.Rows.Cast<UltraGridRow>().Select(r => r.Cells["Exclamation"].Text).ToArray();
+                Assert.Equal(string.Join(";", texts), combo.Text);
+            });
+        }
+
+        [Fact]
         public void Editor_CheckedAndIndeterminateItemsAreListedApart()
         {
             Run(form =>

@@ -130,6 +130,34 @@ Public Class SamplesFormTests
     End Sub
 
     <Fact>
+    Public Sub PeekClosedByItsCloseBox_OpensAgainWithTheGrid()
+        Run(Sub(form, bar)
+                Member(Of UltraNumericEditor)(form, "neAutoShowDelay").Value = 1
+                Dim hover = Function(x As Integer) As Form
+                                GetType(Control).GetMethod("OnMouseMove", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, New Object() {New MouseEventArgs(MouseButtons.None, 0, x, 10, 0)})
+                                For i = 1 To 50
+                                    Application.DoEvents()
+                                    Threading.Thread.Sleep(10)
+                                    Dim open = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f IsNot form AndAlso f.Visible)
+                                    If open IsNot Nothing Then Return open
+                                Next
+                                Return Nothing
+                            End Function
+                Dim peek = hover(100)
+                Assert.NotNull(peek)
+                peek.Close()
+                Application.DoEvents()
+                Dim grid = Member(Of UltraGrid)(form, "peekContentControl")
+                Assert.False(grid.IsDisposed)
+                GetType(Control).GetMethod("OnMouseLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, New Object() {EventArgs.Empty})
+                peek = hover(100)
+                Assert.NotNull(peek)
+                Assert.Same(peek, grid.FindForm())
+                Assert.Equal("Week " & Globalization.DateTimeFormatInfo.CurrentInfo.Calendar.GetWeekOfYear(DateTime.Today, Globalization.DateTimeFormatInfo.CurrentInfo.CalendarWeekRule, Globalization.DateTimeFormatInfo.CurrentInfo.FirstDayOfWeek), bar.Items("Weekly").PeekCaption)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub StyleCombo_SetsTheBarAndTheCalendarLook()
         Run(Sub(form, bar)
                 Dim style = Member(Of UltraComboEditor)(form, "cbeStyle")

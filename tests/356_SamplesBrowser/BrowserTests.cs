@@ -217,6 +217,31 @@ namespace SamplesBrowser.Tests
 			}
 		}
 
+		/// <summary>A search with no match redraws the grid without rows (none of the last term's rows stays active), and a matching one shows rows again.</summary>
+		[Fact]
+		public void SearchWithNoMatchLeavesNoRowsOfTheLastTerm()
+		{
+			using (frmMain form = ShowBrowser())
+			{
+				UltraGrid grid = Get<UltraGrid>(form, "ugFeatureSamples");
+				UltraTextEditor search = Get<UltraTextEditor>(form, "txtSearch");
+				Infragistics.Win.UltraWinTabControl.UltraTabControl tabs = Get<Infragistics.Win.UltraWinTabControl.UltraTabControl>(form, "ultraTabControl1");
+				tabs.SelectedTab = tabs.Tabs["Feature Samples"];
+				search.Text = "UniqueSearchToken";
+				Assert.Equal(new[] { "Grids" }, grid.Rows.Select(r => r.Cells["Name"].Text));
+				grid.ActiveRow = grid.Rows[0];
+				int redraws = 0;
+				grid.Invalidated += (sender, e) => redraws++;
+				search.Text = "UniqueSearchTokenzzqqxx";
+				Assert.Equal(0, grid.Rows.Count);
+				Assert.Null(grid.ActiveRow);
+				Assert.NotEqual(0, redraws);
+				search.Text = "UniqueSearchToken";
+				Assert.Equal(new[] { "Grids" }, grid.Rows.Select(r => r.Cells["Name"].Text));
+				search.Text = string.Empty;
+			}
+		}
+
 		/// <summary>
 		/// A right click on a showcase tile shows its application bar; its Launch button starts the
 		/// sample, and the launch overlay ends once the sample has started.

@@ -1,3 +1,4 @@
+Imports System.Linq
 Imports System.IO
 Imports System.Windows.Forms
 Imports Infragistics.Win.UltraWinTree
@@ -33,6 +34,27 @@ Public Class ExplorerTests
             node.Selected = True
             Dim children As Form() = explorer.MdiChildren
             Assert.Contains(children, Function(f) TypeOf f Is frmSort)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' Choosing an already open sample again brings its tab forward (its form active and in front).
+    <Fact>
+    Public Sub ChoosingAnOpenSampleAgainBringsItsTabForward()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            explorer.Show()
+            Dim client As MdiClient = explorer.Controls.OfType(Of MdiClient)().Single()
+            For Each key As String In New String() {"ExternalFiltering", "Summaries52", "ExternalFiltering"}
+                Dim node As UltraTreeNode = FindSample(explorer, key)
+                explorer.samplesTree.ActiveNode = node
+                node.Selected = True
+                Application.DoEvents()
+                Assert.Equal(node.Tag.ToString(), explorer.ActiveMdiChild.GetType().ToString())
+                Assert.Same(explorer.ActiveMdiChild, client.Controls(0))
+            Next
+            Assert.Single(explorer.MdiChildren.OfType(Of frmExternalFiltering)())
         Finally
             explorer.Dispose()
         End Try

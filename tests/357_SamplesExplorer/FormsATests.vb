@@ -1068,6 +1068,23 @@ Public Class FormsATests
         End Try
     End Sub
 
+    ' frmColumnStyles: the bound drop-down column's list opens with the states (the drop-down, bound to the data set and then its table, keeps no column of the data set).
+    <Fact>
+    Public Sub ColumnStyles_TheBoundDropDownCellListsTheStates()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmColumnStyles = OpenSample(Of frmColumnStyles)(explorer, "ColumnStyles")
+            Dim grid As UltraGrid = form.UltraGrid1
+            grid.ActiveCell = grid.Rows(0).Cells("DropDown/Multi-column bound dropdown")
+            grid.PerformAction(UltraGridAction.EnterEditMode)
+            Dim list As ComboBox = grid.Controls.OfType(Of ComboBox)().Single()
+            Assert.Equal(form.uddStateList.ItemCount, list.Items.Count)
+            Assert.Equal(2, form.uddStateList.DisplayLayout.Bands(0).Columns.Count)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
     ' frmColumnStyles: the columns keep their caption widths and scroll sideways; picking a style scrolls its column into view.
     <Fact>
     Public Sub ColumnStyles_PickingAStyleScrollsItsColumnIntoView()
@@ -1196,6 +1213,8 @@ Public Class FormsATests
         Try
             Dim form As frm51MiscFeatures = OpenSample(Of frm51MiscFeatures)(explorer, "MiscFeatures51")
             Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = form.ultraTabControl_Main
+            ' The rows keep their order, so that each tab's place follows from its index.
+            tabs.MultiRowSelectionStyle = Infragistics.Win.UltraWinTabs.MultiRowSelectionStyle.MaintainRowOrder
             For i As Integer = tabs.Tabs.Count - 1 To 0 Step -1
                 GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tabs, New Object() {New MouseEventArgs(MouseButtons.Left, 1, (i Mod 2) * tabs.Width \ 2 + 10, (i \ 2) * 22 + 10, 0)})
                 Assert.Same(tabs.Tabs(i), tabs.SelectedTab)

@@ -1,3 +1,4 @@
+Imports System.Linq
 Imports System.Collections.Generic
 Imports System.Data
 Imports System.Drawing
@@ -1115,6 +1116,30 @@ Public Class FormsBTests
         End Try
     End Sub
 
+    ' The read-only ID column refuses edits: a click and a typed key leave its cell out of edit mode and its value as it was; the Text column takes them.
+    <Fact>
+    Public Sub ExternalFiltering_IdColumnRefusesEdits()
+        Dim f As New frmExternalFiltering()
+        Try
+            f.Show()
+            Dim g As UltraGrid = Grid(f)
+            g.Refresh()
+            For Each key As String In New String() {"ID", "Text"}
+                Dim cell As UltraGridCell = g.Rows(2).Cells(key)
+                Dim before As String = cell.Text
+                Dim r As Rectangle = g.DisplayLayout.UIElement.GetDescendant(GetType(CellUIElement), cell).Rect
+                GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + 5, 0)})
+                GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, New Object() {New KeyPressEventArgs("9"c)})
+                Assert.Same(cell, g.ActiveCell)
+                Assert.Equal(key = "Text", cell.IsInEditMode)
+                If key = "ID" Then Assert.Equal(before, cell.Text)
+                g.PerformAction(UltraGridAction.ExitEditMode)
+            Next
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
     ' "Greater than 105" picked from the ID column's filter drop-down: the data source gives the rows above 105, and a click in
     ' the grid then asks the data source only for the cells it needs (the filter is not evaluated again on every row).
     <Fact>
@@ -1362,6 +1387,33 @@ Public Class FormsBTests
             Assert.Equal(ViewStyleBand.OutlookGroupBy, g.DisplayLayout.ViewStyleBand)
             CType(Ctl(f, "ultraNumericEditorSummaryFooterSpacingAfter"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = 6
             Assert.Equal(6, o.SummaryFooterSpacingAfter)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' The summary display area list shows a checked row per area on; a click on the Bottom row turns that area on in the grid.
+    <Fact>
+    Public Sub Summaries52DisplayAreaListShowsAndChangesTheAreas()
+        Dim f As New frmSummaries52()
+        Try
+            f.Show()
+            Application.DoEvents()
+            Dim list As UltraGrid = Grid(f, "ultraGridSummaryDisplayArea")
+            Dim o As UltraGridOverride = Grid(f).DisplayLayout.Override
+            Assert.True(list.Width > 300 AndAlso list.Height > 150)
+            Assert.Equal(8, list.Rows.Count)
+            Dim bottom As UltraGridRow = list.Rows.Cast(Of UltraGridRow)().Single(Function(row) SummaryDisplayAreas.Bottom.Equals(row.Cells("SummaryDisplayArea").Value))
+            Dim topFixed As UltraGridRow = list.Rows.Cast(Of UltraGridRow)().Single(Function(row) SummaryDisplayAreas.TopFixed.Equals(row.Cells("SummaryDisplayArea").Value))
+            Assert.Equal(True, topFixed.Cells("Checkbox").Value)
+            Assert.Equal(False, bottom.Cells("Checkbox").Value)
+            list.Refresh()
+            Dim r As Rectangle = list.DisplayLayout.UIElement.GetDescendant(GetType(CellUIElement), bottom.Cells("Description")).Rect
+            Cursor.Position = list.PointToScreen(New Point(r.X + 5, r.Y + r.Height \ 2))
+            GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(list, New Object() {EventArgs.Empty})
+            Assert.True((o.SummaryDisplayArea And SummaryDisplayAreas.Bottom) <> 0)
+            Assert.True((o.SummaryDisplayArea And SummaryDisplayAreas.TopFixed) <> 0)
+            Assert.Equal(True, bottom.Cells("Checkbox").Value)
         Finally
             f.Dispose()
         End Try

@@ -93,6 +93,22 @@ namespace SpinIncrement_CS.Tests
         }
 
         [Fact]
+        public void DateEditors_ShowTheDateAsTheirMaskLaysItOut()
+        {
+            Run(form =>
+            {
+                // {LOC}mm/dd/yyyy hh:mm:ss tt: the full date with its year and the time, in the culture's order and separators.
+                Assert.StartsWith("M", System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern);
+                UltraDateTimeEditor dateEditor = Field<UltraDateTimeEditor>(form, "ultraDateTimeEditor1");
+                dateEditor.Value = new DateTime(2009, 6, 1, 14, 5, 0);
+                Assert.Equal(new DateTime(2009, 6, 1, 14, 5, 0).ToString("MM/dd/yyyy hh:mm:ss tt"), dateEditor.Text);
+                UltraMaskedEdit maskedEdit = Field<UltraMaskedEdit>(form, "ultraMaskedEdit1");
+                maskedEdit.Value = new DateTime(2009, 6, 1);
+                Assert.Equal(new DateTime(2009, 6, 1).ToString("MM/dd/yyyy hh:mm:ss tt"), maskedEdit.Text);
+            });
+        }
+
+        [Fact]
         public void NumericEditor_SpinsByTheChosenStep_AndWrapsPastItsMaximum()
         {
             Run(form =>

@@ -33,6 +33,54 @@ Public Class Form1Tests
         Return DirectCast(GetType(Form1).GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form, Nothing), T)
     End Function
 
+    <Fact>
+    Public Sub TabOrientationCombo_PutsTheTabsDownTheLeftOrRightSide()
+        Run(Sub(form)
+                Dim tabs = form.ultraTabControl1
+                form.coTabOrientation.SelectedItem = TabOrientation.LeftTop
+                Dim page = tabs.SelectedTab.TabPage.Bounds
+                Assert.True(page.Left > 30 AndAlso page.Top < 10 AndAlso page.Right >= tabs.ClientSize.Width - 10)
+                form.coTabOrientation.SelectedItem = TabOrientation.RightTop
+                page = tabs.SelectedTab.TabPage.Bounds
+                Assert.True(page.Left < 10 AndAlso page.Top < 10 AndAlso page.Right < tabs.ClientSize.Width - 30)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DraggingATabOntoAnother_MovesItThere_AndTabSizeHeightAndMarginsPlaceThePage()
+        Run(Sub(form)
+                Dim tabs = form.ultraTabControl1
+                Dim mouse = Sub(name As String, x As Integer) GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tabs, {New MouseEventArgs(MouseButtons.Left, 1, x, 10, 0)})
+                Dim second = tabs.Tabs(1)
+                ' Tab 2 is pressed and released over Tab 4 (the tabs are about 58 px wide).
+                mouse("OnMouseDown", 90)
+                mouse("OnMouseUp", 200)
+                Assert.Equal(3, second.Index)
+                Assert.Equal("Tab 3", tabs.Tabs(1).Text)
+                form.udTabSizeHeight.Value = 40
+                Assert.Equal(40 + 1 + tabs.TabPageMargins.Top, tabs.SelectedTab.TabPage.Top)
+                ' The margin track bars move the page in from the control's edges.
+                Scroll(form.tbTopMargin, 12)
+                Assert.Equal(40 + 1 + 12, tabs.SelectedTab.TabPage.Top)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnAppearanceEditedInTheGrid_ColoursTheTabs()
+        Run(Sub(form)
+                form.optAppearance.Checked = True
+                form.coAppearances.SelectedIndex = 9
+                DirectCast(form.pgAppearance.SelectedObject, Infragistics.Win.Appearance).BackColor = Color.Red
+                Dim tabs = form.ultraTabControl1
+                Using shot As New Bitmap(tabs.Width, tabs.Height)
+                    tabs.DrawToBitmap(shot, New Rectangle(Point.Empty, tabs.Size))
+                    ' The selected first tab is red; the second is not.
+                    Assert.Equal(Color.Red.ToArgb(), shot.GetPixel(5, 5).ToArgb())
+                    Assert.NotEqual(Color.Red.ToArgb(), shot.GetPixel(95, 5).ToArgb())
+                End Using
+            End Sub)
+    End Sub
+
     Private Shared Function LoggedEvents(form As Form1) As String()
         Return form.lvEventLog.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
     End Function
@@ -62,7 +110,7 @@ Public Class Form1Tests
                 Assert.Equal(UltraTabControlStyle.Flat, form.ultraTabControl1.Style)
                 Assert.Equal(TabOrientation.BottomLeft, form.ultraTabControl1.TabOrientation)
                 ' The tabs now run under the page.
-                Assert.Equal(1, form.ultraTabControl1.SelectedTab.TabPage.Top)
+                Assert.Equal(1 + form.ultraTabControl1.TabPageMargins.Top, form.ultraTabControl1.SelectedTab.TabPage.Top)
                 Assert.True(form.ultraTabControl1.SelectedTab.TabPage.Bottom < form.ultraTabControl1.Height - 20)
                 Assert.Equal(LastOf(Of TextOrientation)(), form.ultraTabControl1.TextOrientation)
                 Assert.Equal(NavigationStyle.AutoSelect, form.ultraTabControl1.NavigationStyle)
@@ -178,8 +226,8 @@ Public Class Form1Tests
                 Assert.Equal("CloseButtons", form.wizard.SelectedTab.Key)
                 form.optStyle.Checked = True
                 Assert.Equal("Styles", form.wizard.SelectedTab.Key)
-                ' The wizard shows no tabs: its page fills it.
-                Assert.Equal(1, form.wizard.SelectedTab.TabPage.Top)
+                ' The wizard shows no tabs: its page fills it (inside its page margins).
+                Assert.Equal(1 + form.wizard.TabPageMargins.Top, form.wizard.SelectedTab.TabPage.Top)
             End Sub)
     End Sub
 

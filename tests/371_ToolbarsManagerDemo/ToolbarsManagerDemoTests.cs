@@ -116,6 +116,28 @@ namespace ToolbarsManagerDemo.Tests
         }
 
         [Fact]
+        public void StyleCombo_DrawsTheToolbarsInEachStylesLook()
+        {
+            Run((form, menu, manager) =>
+            {
+                ToolStripComboBox styles = (ToolStripComboBox)Shown(menu, i => i is ToolStripComboBox && ((ToolStripComboBox)i).Items.Contains("ScenicRibbon"));
+                ToolStrip toolbar = styles.Owner;
+                System.Collections.Generic.List<int> backs = new System.Collections.Generic.List<int>();
+                foreach (string style in new[] { "Office2010", "Office2003", "ScenicRibbon" })
+                {
+                    styles.SelectedItem = style;
+                    using (System.Drawing.Bitmap bitmap = new System.Drawing.Bitmap(toolbar.Width, toolbar.Height))
+                    {
+                        toolbar.DrawToBitmap(bitmap, new System.Drawing.Rectangle(System.Drawing.Point.Empty, toolbar.Size));
+                        // The toolbar's background past its last tool.
+                        backs.Add(bitmap.GetPixel(toolbar.Width - 3, 3).ToArgb());
+                    }
+                }
+                Assert.Equal(3, backs.Distinct().Count());
+            });
+        }
+
+        [Fact]
         public void TaskPane_ShowsTheExplorerBarFirst_AndItsHeaderSwitchesToTheGrid()
         {
             Run((form, menu, manager) =>

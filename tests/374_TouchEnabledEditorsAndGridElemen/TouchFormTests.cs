@@ -201,5 +201,42 @@ namespace TouchEnabledEditorsAndGridElements.CS.Tests
             this.Find<UltraComboEditor>("ultraComboEditor_FixedRowIndicator").SelectedIndex = -1;
             Assert.Equal(FixedRowIndicator.None, this.Grid.DisplayLayout.Override.FixedRowIndicator);
         }
+
+        /// <summary>The white pixels of the grid's drawing in the left end of a column header (a check box's inside there).</summary>
+        private int WhitePixelsAtHeaderLeft(UltraGridColumn column)
+        {
+            Rectangle header = column.Header.GetUIElement().Rect;
+            using (Bitmap bitmap = new Bitmap(this.Grid.Width, this.Grid.Height))
+            {
+                this.Grid.DrawToBitmap(bitmap, new Rectangle(Point.Empty, this.Grid.Size));
+                int white = 0;
+                for (int x = header.X + 2; x < header.X + 20; x++)
+                    for (int y = header.Y + 2; y < header.Bottom - 2; y++)
+                        if (bitmap.GetPixel(x, y).GetBrightness() > 0.97f)
+                            white++;
+                return white;
+            }
+        }
+
+        [Fact]
+        public void RowSelectorsAndHeaderCheckBoxes_ShowOnTheGridAsTheirBoxesAreTicked()
+        {
+            this.Find<Infragistics.Win.UltraWinTabControl.UltraTabControl>("ultraTabControl1").SelectedTab = this.Find<Infragistics.Win.UltraWinTabControl.UltraTabControl>("ultraTabControl1").Tabs[1];
+            Application.DoEvents();
+            UIElement grid = this.Grid.DisplayLayout.UIElement;
+            // Row Selectors starts ticked, and the rows show their selectors; unticked they go, ticked again they come back.
+            Assert.NotNull(grid.GetDescendant(typeof(RowSelectorUIElement)));
+            this.Toggle("ultraCheckEditor_EnableRowSelectors");
+            Application.DoEvents();
+            Assert.Null(grid.GetDescendant(typeof(RowSelectorUIElement)));
+            this.Toggle("ultraCheckEditor_EnableRowSelectors");
+            Application.DoEvents();
+            Assert.NotNull(grid.GetDescendant(typeof(RowSelectorUIElement)));
+            // Header Check Box ticked draws a check box at the left of each column header.
+            UltraGridColumn computer = this.Grid.DisplayLayout.Bands[0].Columns["Computer"];
+            int before = this.WhitePixelsAtHeaderLeft(computer);
+            this.Toggle("ultraCheckEditor_EnableHeaderCheckBox");
+            Assert.True(this.WhitePixelsAtHeaderLeft(computer) > before + 50);
+        }
     }
 }

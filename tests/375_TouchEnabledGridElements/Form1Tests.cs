@@ -83,6 +83,45 @@ namespace TouchEnabledGridElements.Tests
         }
 
         [Fact]
+        public void RowSelectors_ShowWhileTheBoxIsTicked()
+        {
+            UIElement grid = this.Grid.DisplayLayout.UIElement;
+            Assert.True(this.Find<UltraCheckEditor>("chkEnableRowSelectors").Checked);
+            Assert.NotNull(grid.GetDescendant(typeof(RowSelectorUIElement)));
+            this.Toggle("chkEnableRowSelectors");
+            Application.DoEvents();
+            Assert.Null(grid.GetDescendant(typeof(RowSelectorUIElement)));
+            this.Toggle("chkEnableRowSelectors");
+            Application.DoEvents();
+            Assert.NotNull(grid.GetDescendant(typeof(RowSelectorUIElement)));
+        }
+
+        /// <summary>The white pixels of the grid's drawing in the left end of a column header (a check box's inside there).</summary>
+        private int WhitePixelsAtHeaderLeft(UltraGridColumn column)
+        {
+            System.Drawing.Rectangle header = column.Header.GetUIElement().Rect;
+            using (System.Drawing.Bitmap bitmap = new System.Drawing.Bitmap(this.Grid.Width, this.Grid.Height))
+            {
+                this.Grid.DrawToBitmap(bitmap, new System.Drawing.Rectangle(System.Drawing.Point.Empty, this.Grid.Size));
+                int white = 0;
+                for (int x = header.X + 2; x < header.X + 20; x++)
+                    for (int y = header.Y + 2; y < header.Bottom - 2; y++)
+                        if (bitmap.GetPixel(x, y).GetBrightness() > 0.97f)
+                            white++;
+                return white;
+            }
+        }
+
+        [Fact]
+        public void HeaderCheckBox_DrawsACheckBoxInEachColumnHeader()
+        {
+            UltraGridColumn computer = this.Grid.DisplayLayout.Bands[0].Columns["Computer"];
+            int before = this.WhitePixelsAtHeaderLeft(computer);
+            this.Toggle("chkEnableHeaderCheckBox");
+            Assert.True(this.WhitePixelsAtHeaderLeft(computer) > before + 50);
+        }
+
+        [Fact]
         public void HeaderCheckBox_ShowsAlwaysThenDefault()
         {
             this.Toggle("chkEnableHeaderCheckBox");

@@ -96,6 +96,21 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub ADueReminder_ShowsTheDesktopAlertOnItsOwn()
+        ClickOnTab(5, form.btnShowDesktopAlert)
+        Dim appointment = Field(Of Appointment)("_appointment")
+        ' The minute to its start has passed.
+        appointment.StartDateTime = DateTime.Now
+        Dim open = DirectCast(GetType(UltraDesktopAlert).GetField("openWindows", Instance).GetValue(form.UltraDesktopAlert1), IEnumerable(Of UltraDesktopAlertWindowInfo))
+        Dim until = DateTime.Now.AddSeconds(3)
+        While Not open.Any() AndAlso DateTime.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        End While
+        Assert.Same(appointment, open.Single().Data)
+    End Sub
+
+    <Fact>
     Public Sub MessageBoxButton_ShowsTheStyledMessageBox()
         Dim titles As New List(Of String)
         Dim closer As New Timer With {.Interval = 200}

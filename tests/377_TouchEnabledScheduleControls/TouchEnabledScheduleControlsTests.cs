@@ -155,6 +155,24 @@ namespace TouchEnabledScheduleControls.Tests
         }
 
         [Fact]
+        public void ADueReminder_ShowsTheDesktopAlertOnItsOwn()
+        {
+            this.Click(5, "btnShowDesktopAlert");
+            Appointment appointment = this.Member<Appointment>("appointment");
+            // The minute to its start has passed.
+            appointment.StartDateTime = DateTime.Now;
+            UltraDesktopAlert alert = this.Member<UltraDesktopAlert>("ultraDesktopAlert1");
+            IEnumerable<UltraDesktopAlertWindowInfo> open = (IEnumerable<UltraDesktopAlertWindowInfo>)typeof(UltraDesktopAlert).GetField("openWindows", Instance).GetValue(alert);
+            DateTime until = DateTime.Now.AddSeconds(3);
+            while (!open.Any() && DateTime.Now < until)
+            {
+                Application.DoEvents();
+                System.Threading.Thread.Sleep(50);
+            }
+            Assert.Same(appointment, open.Single().Data);
+        }
+
+        [Fact]
         public void AlertDismissButton_SwitchesTheReminderOffAndSaysSo()
         {
             this.Click(5, "btnShowDesktopAlert");

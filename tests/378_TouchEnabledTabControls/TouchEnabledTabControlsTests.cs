@@ -85,6 +85,28 @@ namespace TouchEnabledTabControls.Tests
         }
 
         [Fact]
+        public void TabStripOption_ShowsTheStripWithItsLabel_AndBothControlsFitTheirPanel()
+        {
+            Assert.False(this.Strip.Visible);
+            UltraTabStripControl options = this.Member<UltraTabStripControl>("TabOptions");
+            options.SelectedTab = options.Tabs["TabStrip"];
+            Label label = this.Strip.SelectedTab.TabPage.Controls.OfType<Label>().Single();
+            Assert.Equal("Content of Tab 1", label.Text);
+            Assert.True(label.Visible && this.Strip.SelectedTab.TabPage.Visible);
+            System.Drawing.Rectangle panel = this.Member<UltraPanel>("PanelCenter").ClientArea.ClientRectangle;
+            Assert.True(panel.Contains(this.Strip.Bounds) && panel.Contains(this.Tabs.Bounds));
+        }
+
+        [Fact]
+        public void OptionsStrip_ShowsItsTabsDownTheLeftBesideTheOptions()
+        {
+            UltraTabStripControl options = this.Member<UltraTabStripControl>("TabOptions");
+            Control page = options.SharedControlsPage;
+            Assert.True(page.Left > 50 && page.Top < 5);
+            Assert.True(this.Member<Control>("gbxScrollButtons").Right <= page.ClientSize.Width);
+        }
+
+        [Fact]
         public void SelectingATab_MovesTheLabelToItsPage()
         {
             this.Tabs.SelectedTab = this.Tabs.Tabs[2];

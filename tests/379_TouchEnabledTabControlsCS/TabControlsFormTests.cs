@@ -35,9 +35,9 @@ namespace TouchEnabledTabControls.CS.Tests
         }
 
         // "Tab" drives ultraTabControl1, "TabStrip" drives ultraTabStripControl1: each has its own handlers.
-        private UltraTabControl Target(string which)
+        private UltraTabControlBase Target(string which)
         {
-            return which == "Tab" ? this.Member<UltraTabControl>("ultraTabControl1") : this.Member<UltraTabStripControl>("ultraTabStripControl1");
+            return which == "Tab" ? (UltraTabControlBase)this.Member<UltraTabControl>("ultraTabControl1") : this.Member<UltraTabStripControl>("ultraTabStripControl1");
         }
 
         [Theory]
@@ -48,6 +48,16 @@ namespace TouchEnabledTabControls.CS.Tests
             Assert.Equal(ScrollButtonTypes.NextPrevious, this.Target(which).ScrollButtonTypes);
             Assert.Equal(TabCloseButtonLocation.None, this.Target(which).CloseButtonLocation);
             Assert.Equal(UltraTabControlStyle.Default, this.Target(which).Style);
+        }
+
+        [Fact]
+        public void Captions_NameTheControlsOnTheMainTabs_AndNumberTheStripsTabs()
+        {
+            UltraTabControl main = this.Member<UltraTabControl>("ultraTabControl_Main");
+            Assert.Equal(new[] { "UltraTabControl", "UltraTabStripControl" }, System.Linq.Enumerable.ToArray(System.Linq.Enumerable.Select(main.Tabs, t => t.Text)));
+            UltraTabStripControl strip = this.Member<UltraTabStripControl>("ultraTabStripControl1");
+            Assert.Equal("Tab 1", strip.Tabs[0].Text);
+            Assert.Equal("Tab 12", strip.Tabs[strip.Tabs.Count - 1].Text);
         }
 
         [Fact]

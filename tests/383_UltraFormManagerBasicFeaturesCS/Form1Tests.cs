@@ -97,5 +97,31 @@ namespace UltraFormManagerBasicFeatures_CS.Tests
             this.Member<UltraComboEditor>("cmbStyle").SelectedIndex = lastStyle;
             Assert.Equal(Enum.GetValues(typeof(UltraFormStyle)).GetValue(lastStyle), this.Settings.Style);
         }
+
+        /// <summary>The control as it paints itself.</summary>
+        private static int[] Pixels(Control control)
+        {
+            using (System.Drawing.Bitmap bitmap = new System.Drawing.Bitmap(control.Width, control.Height))
+            {
+                control.DrawToBitmap(bitmap, new System.Drawing.Rectangle(System.Drawing.Point.Empty, control.Size));
+                int[] pixels = new int[bitmap.Width * bitmap.Height];
+                for (int i = 0; i < pixels.Length; i++)
+                    pixels[i] = bitmap.GetPixel(i % bitmap.Width, i / bitmap.Width).ToArgb();
+                return pixels;
+            }
+        }
+
+        [Fact]
+        public void StyleLists_ChangeHowTheCaptionIsDrawn()
+        {
+            UltraFormDockArea caption = this.Member<UltraFormDockArea>("_Form1_UltraFormManager_Dock_Area_Top");
+            Assert.True(caption.Height > 0 && caption.Width > 0);
+            int[] before = Pixels(caption);
+            this.Member<UltraComboEditor>("cmbStyle").SelectedIndex = 2;
+            int[] styled = Pixels(caption);
+            Assert.NotEqual(before, styled);
+            this.Member<UltraComboEditor>("cmbFrmDisplayStyle").SelectedIndex = 1;
+            Assert.NotEqual(styled, Pixels(caption));
+        }
     }
 }

@@ -51,6 +51,7 @@ public class DoctorPanelTests
             var panel = form.Controls.OfType<FlowLayoutPanel>().Single().Controls.OfType<DoctorPanel>().First();
             var dayView = Find<UltraDayView>(panel, "dvSchedule");
             Assert.Equal(nextDay, dayView.CalendarInfo.ActiveDay.Date);
+            Assert.Equal(nextDay, dayView.VisibleDays.Cast<VisibleDay>().Single().Date);
             Assert.Equal(form.Data.Doctors[0].MedicalAppointments.Count, dayView.CalendarInfo.Appointments.Count);
             Assert.Equal(nextDay.Add(Doctor.WorkDayStart), dayView.CalendarInfo.Appointments[0].StartDateTime);
         }

@@ -48,6 +48,30 @@ public class Form1Tests
     }
 
     [Fact]
+    public void ASelectedFlight_ShowsItsTextInTheHighlightsTextColour()
+    {
+        using (var form = new Form1())
+        {
+            form.Show();
+            var tree = Find<UltraTree>(form, "UltraTree1");
+            tree.Nodes[0].Expanded = true;
+            var flight = tree.Nodes[0].Nodes[0];
+            flight.Selected = true;
+            Application.DoEvents();
+            var appearance = new Infragistics.Win.AppearanceData();
+            var requested = Infragistics.Win.AppearancePropFlags.BackColor | Infragistics.Win.AppearancePropFlags.ForeColor;
+            flight.ResolveAppearance(ref appearance, ref requested);
+            Assert.Equal(System.Drawing.SystemColors.Highlight, appearance.BackColor);
+            Assert.Equal(System.Drawing.SystemColors.HighlightText, appearance.ForeColor);
+            // An unselected flight keeps its sea green.
+            appearance = new Infragistics.Win.AppearanceData();
+            requested = Infragistics.Win.AppearancePropFlags.ForeColor;
+            tree.Nodes[0].Nodes[1].ResolveAppearance(ref appearance, ref requested);
+            Assert.Equal(System.Drawing.Color.SeaGreen, appearance.ForeColor);
+        }
+    }
+
+    [Fact]
     public void ActivatingAFlight_ShowsItsDetails()
     {
         using (var form = new Form1())

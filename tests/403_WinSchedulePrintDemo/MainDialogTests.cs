@@ -87,6 +87,18 @@ namespace WinSchedulePrintDemo.Tests
         }
 
         [Fact]
+        public void MyCalendars_ListsTheUnassignedOwner()
+        {
+            Run((main, child) =>
+            {
+                UltraTree tree = Member<UltraTree>(main, "treCalendarList");
+                Assert.Equal(1, tree.Nodes.Count);
+                Assert.Equal(WinSchedulePrintDemo.Properties.Resources.Unassigned, tree.Nodes[0].Text);
+                Assert.Equal(CheckState.Checked, tree.Nodes[0].CheckedState);
+            });
+        }
+
+        [Fact]
         public void OwnerList_FollowsTheOwners_AndSpaceChecksEverySelectedNode()
         {
             Run((main, child) =>

@@ -5,7 +5,8 @@ namespace Infragistics.Win
 	{
 		Default,
 		Text,
-		Editor,
+		// 392's header element asks for area 8, which its editor owner answers as Editor with the "header" custom area.
+		Editor = 8,
 		Value,
 	}
 }

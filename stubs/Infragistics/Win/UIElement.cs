@@ -196,9 +196,10 @@ namespace Infragistics.Win
 			return type.IsInstanceOfType(this.PrimaryContext) ? this.PrimaryContext : null;
 		}
 
+		/// <summary>This element where it is of the type, else its nearest parent of the type.</summary>
 		public UIElement GetAncestor(Type type)
 		{
-			for (UIElement element = this.parent; element != null; element = element.parent)
+			for (UIElement element = this; element != null; element = element.parent)
 			{
 				if (type.IsInstanceOfType(element))
 					return element;

@@ -18,7 +18,14 @@ namespace Infragistics.Win
 			else
 				player.PlaySync();
 		}
-		public DefaultableBoolean UseOsThemes { get; set; }
+		private DefaultableBoolean useOsThemes;
+
+		/// <summary>Whether the control draws in the system's themed look (False: its own plain raised look); a change draws it again.</summary>
+		public DefaultableBoolean UseOsThemes
+		{
+			get { return this.useOsThemes; }
+			set { this.useOsThemes = value; this.Invalidate(); }
+		}
 
 		// Tells the control that the DPI it is shown at has changed; the control repaints.
 		public virtual void NotifyDpiChanged()

@@ -16,6 +16,16 @@ namespace Infragistics.Win.IGControls
 			get { return this.menuItems; }
 		}
 
+		// Raises Popup, then shows the items as a menu at the point of the control.
+		public void Show(System.Windows.Forms.Control control, System.Drawing.Point position)
+		{
+			this.OnPopup(EventArgs.Empty);
+			System.Windows.Forms.ContextMenu menu = new System.Windows.Forms.ContextMenu();
+			foreach (ContextMenuItem item in this.menuItems)
+				menu.MenuItems.Add(item);
+			menu.Show(control, position);
+		}
+
 		protected virtual void OnPopup(EventArgs e)
 		{
 			if (this.Popup != null)

@@ -5,8 +5,9 @@ namespace Infragistics.Win.Layout
 	{
 		private readonly Insets insets = new Insets();
 
-		public int OriginX { get; set; }
-		public int OriginY { get; set; }
+		/// <summary>The column and row of the item; -1 (left unset) places it relative to the items before it (see the grid-bag panel's Arrange).</summary>
+		public int OriginX { get; set; } = -1;
+		public int OriginY { get; set; } = -1;
 		public int SpanX { get; set; } = 1;
 		public int SpanY { get; set; } = 1;
 		public float WeightX { get; set; }

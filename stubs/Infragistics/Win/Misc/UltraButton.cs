@@ -7,7 +7,14 @@ namespace Infragistics.Win.Misc
     {
         public Appearance Appearance { get; set; } = new Appearance();
         public Appearance HotTrackAppearance { get; set; } = new Appearance();
-        public UIElementButtonStyle ButtonStyle { get; set; }
+        private UIElementButtonStyle buttonStyle;
+
+        /// <summary>The button's look: each style its own face colour and flat or popup border (StyleLook).</summary>
+        public UIElementButtonStyle ButtonStyle
+        {
+            get { return this.buttonStyle; }
+            set { this.buttonStyle = value; StyleLook.Apply(this, value); }
+        }
         public bool ShowFocusRect { get; set; } = true;
         public IUIElementDrawFilter DrawFilter { get; set; }
         public bool UseAppStyling { get; set; } = true;
@@ -37,6 +44,41 @@ namespace Infragistics.Win.Misc
             System.Reflection.FieldInfo flags = typeof(ButtonBase).GetField("text_format_flags", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
             if (flags != null)
                 flags.SetValue(this, (TextFormatFlags)flags.GetValue(this) & ~(TextFormatFlags)0x2000);
+        }
+
+        private bool hot;
+
+        /// <summary>
+        /// Over the face: the appearance's background image (the disabled one while disabled, the hot-track one under the mouse
+        /// where hot tracking is on), stretched, and its image (centred, or at the left beside a text).
+        /// </summary>
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            base.OnPaint(e);
+            System.Drawing.Image background = this.Appearance.ImageBackground;
+            if (!this.Enabled && this.Appearance.ImageBackgroundDisabled != null)
+                background = this.Appearance.ImageBackgroundDisabled;
+            else if (this.Enabled && this.hot && this.UseHotTracking != DefaultableBoolean.False && this.HotTrackAppearance.ImageBackground != null)
+                background = this.HotTrackAppearance.ImageBackground;
+            if (background != null)
+                e.Graphics.DrawImage(background, this.ClientRectangle);
+            System.Drawing.Image image = this.Appearance.Image as System.Drawing.Image;
+            if (image != null)
+                e.Graphics.DrawImage(image, string.IsNullOrEmpty(this.Text) ? (this.Width - image.Width) / 2 : 4, (this.Height - image.Height) / 2, image.Width, image.Height);
+        }
+
+        protected override void OnMouseEnter(System.EventArgs e)
+        {
+            this.hot = true;
+            this.Invalidate();
+            base.OnMouseEnter(e);
+        }
+
+        protected override void OnMouseLeave(System.EventArgs e)
+        {
+            this.hot = false;
+            this.Invalidate();
+            base.OnMouseLeave(e);
         }
     }
 }

@@ -45,12 +45,13 @@ namespace Infragistics.Win.Misc
 		{
 			if (items.Count == 0)
 				return;
+			Dictionary<Control, Point> origins = ResolveOrigins(items, constraints);
 			int columns = 0, rows = 0;
 			foreach (Control control in items)
 			{
 				GridBagConstraint c = constraints[control];
-				columns = System.Math.Max(columns, System.Math.Max(0, c.OriginX) + System.Math.Max(1, c.SpanX));
-				rows = System.Math.Max(rows, System.Math.Max(0, c.OriginY) + System.Math.Max(1, c.SpanY));
+				columns = System.Math.Max(columns, origins[control].X + System.Math.Max(1, c.SpanX));
+				rows = System.Math.Max(rows, origins[control].Y + System.Math.Max(1, c.SpanY));
 			}
 			int[] widths = new int[columns], heights = new int[rows];
 			float[] weightsX = new float[columns], weightsY = new float[rows];
@@ -58,7 +59,7 @@ namespace Infragistics.Win.Misc
 			{
 				GridBagConstraint c = constraints[control];
 				Size size = preferredSizeOf(control);
-				int x = System.Math.Max(0, c.OriginX), y = System.Math.Max(0, c.OriginY);
+				int x = origins[control].X, y = origins[control].Y;
 				int spanX = System.Math.Max(1, c.SpanX), spanY = System.Math.Max(1, c.SpanY);
 				for (int i = x; i < x + spanX; i++)
 					widths[i] = System.Math.Max(widths[i], (size.Width + c.Insets.Left + c.Insets.Right) / spanX);
@@ -72,7 +73,7 @@ namespace Infragistics.Win.Misc
 			foreach (Control control in items)
 			{
 				GridBagConstraint c = constraints[control];
-				int x = System.Math.Max(0, c.OriginX), y = System.Math.Max(0, c.OriginY);
+				int x = origins[control].X, y = origins[control].Y;
 				Rectangle cell = new Rectangle(area.X + Sum(widths, 0, x), area.Y + Sum(heights, 0, y), Sum(widths, x, System.Math.Max(1, c.SpanX)), Sum(heights, y, System.Math.Max(1, c.SpanY)));
 				cell = new Rectangle(cell.X + c.Insets.Left, cell.Y + c.Insets.Top, System.Math.Max(0, cell.Width - c.Insets.Left - c.Insets.Right), System.Math.Max(0, cell.Height - c.Insets.Top - c.Insets.Bottom));
 				Size size = preferredSizeOf(control);
@@ -83,6 +84,48 @@ namespace Infragistics.Win.Misc
 				int top = anchor.StartsWith("North") ? cell.Y : anchor.StartsWith("South") ? cell.Bottom - height : cell.Y + (cell.Height - height) / 2;
 				control.SetBounds(left, top, width, height);
 			}
+		}
+
+		/// <summary>Each item's column and row, in the items' order: an unset (negative) origin is relative to the items before it:
+		/// a set column with an unset row takes the first row below the items already in its columns; a set row with an unset
+		/// column the first column right of the items already in its rows; both unset, the cell right of the item before.</summary>
+		private static Dictionary<Control, Point> ResolveOrigins(List<Control> items, Dictionary<Control, GridBagConstraint> constraints)
+		{
+			Dictionary<Control, Point> origins = new Dictionary<Control, Point>();
+			Dictionary<int, int> columnBottoms = new Dictionary<int, int>(), rowEnds = new Dictionary<int, int>();
+			System.Func<Dictionary<int, int>, int, int, int> next = (used, from, span) =>
+			{
+				int free = 0, end;
+				for (int i = from; i < from + span; i++)
+					if (used.TryGetValue(i, out end))
+						free = System.Math.Max(free, end);
+				return free;
+			};
+			int previousX = 0, previousY = 0, previousSpanX = 0;
+			foreach (Control control in items)
+			{
+				GridBagConstraint c = constraints[control];
+				int spanX = System.Math.Max(1, c.SpanX), spanY = System.Math.Max(1, c.SpanY);
+				int x = c.OriginX, y = c.OriginY;
+				if (x < 0 && y < 0)
+				{
+					x = previousX + previousSpanX;
+					y = previousY;
+				}
+				else if (y < 0)
+					y = next(columnBottoms, x, spanX);
+				else if (x < 0)
+					x = next(rowEnds, y, spanY);
+				for (int i = x; i < x + spanX; i++)
+					columnBottoms[i] = System.Math.Max(next(columnBottoms, i, 1), y + spanY);
+				for (int i = y; i < y + spanY; i++)
+					rowEnds[i] = System.Math.Max(next(rowEnds, i, 1), x + spanX);
+				origins[control] = new Point(x, y);
+				previousX = x;
+				previousY = y;
+				previousSpanX = spanX;
+			}
+			return origins;
 		}
 
 		private Size PreferredSizeOf(Control control)

@@ -23,5 +23,12 @@ namespace Infragistics.Win.Misc
 		public string StyleSetName { get; set; }
 		public bool WrapText { get; set; } = true;
 		public UIElementBorderStyle HeaderBorderStyle { get; set; }
+
+		/// <summary>Lays out the docked children once the box exists (Mono's group box does not do it on its own after a suspended layout).</summary>
+		protected override void OnCreateControl()
+		{
+			base.OnCreateControl();
+			this.PerformLayout();
+		}
 	}
 }

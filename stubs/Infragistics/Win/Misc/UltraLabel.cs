@@ -26,8 +26,43 @@ namespace Infragistics.Win.Misc
             set
             {
                 this.appearance = value ?? new Appearance();
-                this.appearance.Changed += (sender, e) => this.Invalidate();
+                this.appearance.Changed += (sender, e) => { this.Invalidate(); this.FitAutoSize(); };
                 this.Invalidate();
+                this.FitAutoSize();
+            }
+        }
+
+        /// <summary>An auto-sized label is sized again for its look (by itself, or by its parent's layout).</summary>
+        private void FitAutoSize()
+        {
+            if (!this.AutoSize)
+                return;
+            if (this.Parent is FlowLayoutPanel || this.Parent is TableLayoutPanel)
+                this.Parent.PerformLayout(this, "Appearance");
+            else
+                this.Size = this.GetPreferredSize(Size.Empty);
+        }
+
+        /// <summary>An auto-sized label fits its text as drawn without filters: in the appearance's font (its size, name and bold), after its image.</summary>
+        public override Size GetPreferredSize(Size proposedSize)
+        {
+            Image image = this.Appearance.Image as Image;
+            Font font = AppearancePainting.CreateFont(this.Font, this.Appearance.FontData);
+            bool bold = this.LookIsBold;
+            if (this.drawFilter != null || this.creationFilter != null || image == null && font == null && !bold)
+            {
+                if (font != null)
+                    font.Dispose();
+                return base.GetPreferredSize(proposedSize);
+            }
+            using (font)
+            using (Font boldFont = bold ? new Font(font ?? this.Font, FontStyle.Bold) : null)
+            {
+                int maxWidth = this.MaximumSize.Width > 0 ? this.MaximumSize.Width : int.MaxValue;
+                Size text = TextRenderer.MeasureText(this.Text, boldFont ?? font ?? this.Font, new Size(maxWidth, int.MaxValue), maxWidth < int.MaxValue ? TextFormatFlags.WordBreak : TextFormatFlags.SingleLine);
+                int imageWidth = image != null ? image.Width + 4 : 0;
+                Padding padding = base.Padding;
+                return new Size(System.Math.Min(maxWidth, text.Width + imageWidth + padding.Horizontal), System.Math.Max(text.Height, image != null ? image.Height : 0) + padding.Vertical);
             }
         }
         public bool UseAppStyling { get; set; } = true;

@@ -268,6 +268,14 @@ namespace Infragistics.Win.UltraWinCalcManager
 			expression = Prepare(expression);
 			if (expression == null)
 				return null;
+			return EvaluateWithError(expression);
+		}
+
+		/// <summary>The expression's value by ClosedXML: a number, text or boolean, an error value for an error (#VALUE! where it cannot be read), or null for a blank.</summary>
+		private static object EvaluateWithError(string expression)
+		{
+			if (expression == null)
+				return null;
 			ClosedXML.Excel.XLCellValue value;
 			try
 			{
@@ -339,11 +347,32 @@ namespace Infragistics.Win.UltraWinCalcManager
 					continue;
 				bool resolved;
 				string expression = ResolveReferences(pair.Value.Formula, out resolved);
-				if (!resolved)
-					continue;
-				object result = Evaluate(Prepare(expression));
+				object result;
+				if (resolved)
+				{
+					Infragistics.Win.CalcEngine.UltraCalcErrorValue error;
+					expression = Prepare(expression, out error);
+					result = error ?? EvaluateWithError(expression);
+				}
+				else
+				{
+					// A reference to a control holding text that is no number gives #VALUE!; other references (empty, unknown) leave the control as it is.
+					if (!ReferencesText(pair.Value.Formula))
+						continue;
+					result = new Infragistics.Win.CalcEngine.UltraCalcErrorValue(Infragistics.Win.CalcEngine.UltraCalcErrorCode.Value, "A value of the formula is not a number.");
+				}
 				if (result == null)
 					continue;
+				Infragistics.Win.CalcEngine.UltraCalcErrorValue errorResult = result as Infragistics.Win.CalcEngine.UltraCalcErrorValue;
+				ShowError(pair.Key, pair.Value, errorResult);
+				if (errorResult != null)
+				{
+					// An error shows as its code ("#NUM!") in the control, with the error icon beside it.
+					results.Remove(pair.Key);
+					if (SetValue(pair.Key, pair.Value, errorResult.ToString()))
+						changed = true;
+					continue;
+				}
 				if (result is double)
 					results[pair.Key] = (double)result;
 				FormatValueEventArgs args = new FormatValueEventArgs(pair.Key, new Infragistics.Win.CalcEngine.UltraCalcValue(result), Convert.ToString(result, System.Globalization.CultureInfo.CurrentCulture));
@@ -354,14 +383,73 @@ namespace Infragistics.Win.UltraWinCalcManager
 			return changed;
 		}
 
+		/// <summary>Whether one of the formula's references [//name] names a control holding text that is no number.</summary>
+		private bool ReferencesText(string formula)
+		{
+			foreach (System.Text.RegularExpressions.Match match in System.Text.RegularExpressions.Regex.Matches(formula, @"\[//([^\]]+)\]"))
+			{
+				string reference = match.Groups[1].Value.Trim();
+				double number;
+				foreach (System.Collections.Generic.KeyValuePair<System.Windows.Forms.Control, CalcSettings> pair in calcSettings)
+				{
+					if (reference != (string.IsNullOrEmpty(pair.Value.Alias) ? pair.Key.Name : pair.Value.Alias) || results.ContainsKey(pair.Key))
+						continue;
+					System.Reflection.PropertyInfo property = pair.Key.GetType().GetProperty(string.IsNullOrEmpty(pair.Value.PropertyName) ? "Text" : pair.Value.PropertyName, System.Type.EmptyTypes);
+					string text = property == null ? null : property.GetValue(pair.Key, null) as string;
+					if (!string.IsNullOrWhiteSpace(text) && !double.TryParse(text, System.Globalization.NumberStyles.Float | System.Globalization.NumberStyles.AllowThousands, System.Globalization.CultureInfo.CurrentCulture, out number))
+						return true;
+				}
+			}
+			return false;
+		}
+
+		private System.Windows.Forms.ErrorProvider errorProvider;
+
+		/// <summary>Shows the error icon beside the control (at its CalcSettings' ErrorIconAlignment, the error's message as its tip), or takes it away (error null).</summary>
+		private void ShowError(System.Windows.Forms.Control control, CalcSettings settings, Infragistics.Win.CalcEngine.UltraCalcErrorValue error)
+		{
+			if (error == null && this.errorProvider == null)
+				return;
+			if (this.errorProvider == null)
+				this.errorProvider = new System.Windows.Forms.ErrorProvider { BlinkStyle = System.Windows.Forms.ErrorBlinkStyle.NeverBlink };
+			if (error != null)
+			{
+				System.Windows.Forms.ErrorIconAlignment alignment;
+				switch (settings.ErrorIconAlignment)
+				{
+					case CalcErrorIconAlignment.BottomLeft: alignment = System.Windows.Forms.ErrorIconAlignment.BottomLeft; break;
+					case CalcErrorIconAlignment.BottomRight: alignment = System.Windows.Forms.ErrorIconAlignment.BottomRight; break;
+					case CalcErrorIconAlignment.MiddleLeft: alignment = System.Windows.Forms.ErrorIconAlignment.MiddleLeft; break;
+					case CalcErrorIconAlignment.TopLeft: alignment = System.Windows.Forms.ErrorIconAlignment.TopLeft; break;
+					case CalcErrorIconAlignment.TopRight: alignment = System.Windows.Forms.ErrorIconAlignment.TopRight; break;
+					default: alignment = System.Windows.Forms.ErrorIconAlignment.MiddleRight; break;
+				}
+				this.errorProvider.SetIconAlignment(control, alignment);
+			}
+			this.errorProvider.SetError(control, error == null ? string.Empty : string.IsNullOrEmpty(error.Message) ? error.ToString() : error.ToString() + " " + error.Message);
+		}
+
+		/// <summary>The error a formula shows in its control, or null where it shows a value.</summary>
+		internal string GetError(System.Windows.Forms.Control control)
+		{
+			return this.errorProvider == null ? null : this.errorProvider.GetError(control);
+		}
+
 		/// <summary>The last number each control's formula gave (what [//alias] reads, before FormatValue formats it for the control).</summary>
 		private readonly System.Collections.Generic.Dictionary<System.Windows.Forms.Control, double> results = new System.Collections.Generic.Dictionary<System.Windows.Forms.Control, double>();
 
 		/// <summary>The expression as ClosedXML reads it: no space between a function's name and its parenthesis ("sum ( ... )", which the calc manager's formulas allow), calls of registered functions replaced by their results; null when such a call gives an error.</summary>
 		private string Prepare(string expression)
 		{
+			Infragistics.Win.CalcEngine.UltraCalcErrorValue error;
+			return Prepare(expression, out error);
+		}
+
+		/// <summary>As Prepare(expression); error is the error value a registered function gave (the result is then null).</summary>
+		private string Prepare(string expression, out Infragistics.Win.CalcEngine.UltraCalcErrorValue error)
+		{
 			expression = System.Text.RegularExpressions.Regex.Replace(expression, @"(?<=[A-Za-z_])\s+\(", "(");
-			return EvaluateUserDefinedFunctions(ref expression) ? expression : null;
+			return EvaluateUserDefinedFunctions(ref expression, out error) ? expression : null;
 		}
 
 		private readonly System.Collections.Generic.Dictionary<string, Infragistics.Win.CalcEngine.UltraCalcFunction> userDefinedFunctions = new System.Collections.Generic.Dictionary<string, Infragistics.Win.CalcEngine.UltraCalcFunction>(StringComparer.OrdinalIgnoreCase);
@@ -376,8 +464,9 @@ namespace Infragistics.Win.UltraWinCalcManager
 		}
 
 		/// <summary>Replaces each call of a registered function whose arguments are numbers by its result, innermost first; false when a call gives an error.</summary>
-		private bool EvaluateUserDefinedFunctions(ref string expression)
+		private bool EvaluateUserDefinedFunctions(ref string expression, out Infragistics.Win.CalcEngine.UltraCalcErrorValue error)
 		{
+			error = null;
 			if (userDefinedFunctions.Count == 0)
 				return true;
 			string pattern = @"\b(" + string.Join("|", System.Linq.Enumerable.Select(userDefinedFunctions.Keys, System.Text.RegularExpressions.Regex.Escape)) + @")\(([^()]*)\)";
@@ -399,7 +488,10 @@ namespace Infragistics.Win.UltraWinCalcManager
 				function.PerformEvaluation(stack, args.Length);
 				Infragistics.Win.CalcEngine.UltraCalcValue result = stack.Pop();
 				if (result.IsError)
+				{
+					error = result.ToErrorValue();
 					return false;
+				}
 				expression = expression.Substring(0, match.Index) + result.ToDouble().ToString("R", System.Globalization.CultureInfo.InvariantCulture) + expression.Substring(match.Index + match.Length);
 			}
 			return false;

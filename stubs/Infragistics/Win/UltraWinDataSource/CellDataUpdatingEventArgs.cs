@@ -9,6 +9,7 @@ namespace Infragistics.Win.UltraWinDataSource
 		public UltraDataRow Row { get; set; }
 		public UltraDataColumn Column { get; set; }
 		public object NewValue { get; set; }
-		public bool CacheData { get; set; }
+		/// <summary>Whether the row keeps the new value (else the next read asks CellDataRequested again).</summary>
+		public bool CacheData { get; set; } = true;
 	}
 }

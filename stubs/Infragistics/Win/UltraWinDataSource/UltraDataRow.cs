@@ -77,6 +77,13 @@ namespace Infragistics.Win.UltraWinDataSource
 			}
 		}
 
+		/// <summary>The value of the cell in the column at the given position of the band.</summary>
+		public object this[int columnIndex]
+		{
+			get { return this[this.Band.Columns[columnIndex]]; }
+			set { this[this.Band.Columns[columnIndex]] = value; }
+		}
+
 		/// <summary>Sets the value of the cell in the column at the given position of the band.</summary>
 		public void SetCellValue(int columnIndex, object value)
 		{

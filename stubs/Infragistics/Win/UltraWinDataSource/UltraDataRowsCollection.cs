@@ -74,7 +74,7 @@ namespace Infragistics.Win.UltraWinDataSource
 		/// <summary>
 		/// Adds rows up to or removes rows down to count (kept rows stay as they are); each new row
 		/// raises InitializeDataRow once all new rows exist. With notifyBoundControls bound lists
-		/// get a reset when the count changed.
+		/// get a reset, so that they read the rows again even when the count stayed.
 		/// </summary>
 		public void SetCount(int count, bool notifyBoundControls)
 		{
@@ -85,7 +85,7 @@ namespace Infragistics.Win.UltraWinDataSource
 				this.rows.Add(new UltraDataRow(this));
 			for (int i = oldCount; i < count; i++)
 				this.Band.DataSource.OnInitializeDataRow(this.rows[i]);
-			if (notifyBoundControls && count != oldCount && this.listChanged != null)
+			if (notifyBoundControls && this.listChanged != null)
 				this.listChanged(this, new ListChangedEventArgs(ListChangedType.Reset, -1));
 		}
 
@@ -99,12 +99,13 @@ namespace Infragistics.Win.UltraWinDataSource
 			return row;
 		}
 
-		/// <summary>Adds a row holding the given values in column order; bound lists are told of it.</summary>
+		/// <summary>Adds a row holding the given values in column order (a null leaves the cell unset, so CellDataRequested gives it); bound lists are told of it.</summary>
 		public UltraDataRow Add(params object[] cellValues)
 		{
 			UltraDataRow row = new UltraDataRow(this);
 			for (int i = 0; i < cellValues.Length; i++)
-				row[this.Band.Columns[i]] = cellValues[i];
+				if (cellValues[i] != null)
+					row[this.Band.Columns[i]] = cellValues[i];
 			this.rows.Add(row);
 			if (this.listChanged != null)
 				this.listChanged(this, new ListChangedEventArgs(ListChangedType.ItemAdded, this.rows.Count - 1));

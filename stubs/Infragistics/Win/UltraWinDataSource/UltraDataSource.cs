@@ -13,7 +13,8 @@ namespace Infragistics.Win.UltraWinDataSource
 
 		public UltraDataSource()
 		{
-			this.band = new UltraDataBand(this, null, string.Empty);
+			// The top band's key until one is set (designers name the band and members after it).
+			this.band = new UltraDataBand(this, null, "Band 0");
 		}
 
 		public UltraDataSource(IContainer container)
@@ -39,6 +40,15 @@ namespace Infragistics.Win.UltraWinDataSource
 		}
 		public event System.EventHandler<RowDeletingEventArgs> RowDeleting;
 		public event System.EventHandler<CellDataUpdatingEventArgs> CellDataUpdating;
+
+		/// <summary>Raises CellDataUpdating for a value a bound control writes to a cell.</summary>
+		internal CellDataUpdatingEventArgs OnCellDataUpdating(UltraDataRow row, UltraDataColumn column, object newValue)
+		{
+			CellDataUpdatingEventArgs e = new CellDataUpdatingEventArgs { Row = row, Column = column, NewValue = newValue };
+			if (this.CellDataUpdating != null)
+				this.CellDataUpdating(this, e);
+			return e;
+		}
 
 		/// <summary>The top band.</summary>
 		public UltraDataBand Band

@@ -68,6 +68,14 @@ namespace Infragistics.Win.UltraWinEditors
 		protected override void OnPaint(PaintEventArgs e)
 		{
 			int half = this.Height / 2;
+			// The owner's button style, where it has one, draws the buttons in its look.
+			Enum look = StyleLook.ButtonsOf(this.Parent);
+			if (!StyleLook.IsDefault(look))
+			{
+				StyleLook.DrawButton(e.Graphics, new System.Drawing.Rectangle(0, 0, this.Width, half), look, ArrowDirection.Up);
+				StyleLook.DrawButton(e.Graphics, new System.Drawing.Rectangle(0, half, this.Width, this.Height - half), look, ArrowDirection.Down);
+				return;
+			}
 			ControlPaint.DrawScrollButton(e.Graphics, 0, 0, this.Width, half, ScrollButton.Up, ButtonState.Normal);
 			ControlPaint.DrawScrollButton(e.Graphics, 0, half, this.Width, this.Height - half, ScrollButton.Down, ButtonState.Normal);
 		}

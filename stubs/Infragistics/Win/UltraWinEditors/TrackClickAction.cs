@@ -4,13 +4,14 @@ namespace Infragistics.Win.UltraWinEditors
 	public enum TrackClickAction
 	{
 		Default,
+		// 141's VB sample sets 1 where its C# twin names MoveToPosition.
+		MoveToPosition = 1,
 		None,
 		SmallChange,
 		LargeChange,
 		SnapToMouse,
 		JumpTo,
 		MoveToMousePosition,
-		MoveToPosition,
 		SnapToThumb
 	}
 }

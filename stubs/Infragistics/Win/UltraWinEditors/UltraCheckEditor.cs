@@ -55,7 +55,14 @@ namespace Infragistics.Win.UltraWinEditors
         }
         public string StyleLibraryName { get; set; }
         public DefaultableBoolean UseOsThemes { get; set; }
-        public UIElementButtonStyle ButtonStyle { get; set; }
+        private UIElementButtonStyle buttonStyle;
+
+        /// <summary>The check box's look: each style its own back colour and flat or popup box (StyleLook).</summary>
+        public UIElementButtonStyle ButtonStyle
+        {
+            get { return this.buttonStyle; }
+            set { this.buttonStyle = value; StyleLook.Apply(this, value); }
+        }
         public bool UseAppStyling { get; set; } = true;
         public System.Drawing.Color BackColorInternal { get; set; }
         public bool UseMnemonics { get; set; } = true;

@@ -18,7 +18,13 @@ namespace Infragistics.Win.UltraWinEditors
 
         public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
         public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
-        public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
+        /// <summary>The editor's look: each style draws its own back colour and border (StyleLook).</summary>
+        public EmbeddableElementDisplayStyle DisplayStyle
+        {
+            get { return this.displayStyle; }
+            set { this.displayStyle = value; Infragistics.Win.StyleLook.Apply(this, value); }
+        }
+        private EmbeddableElementDisplayStyle displayStyle;
         private object value;
 
         public event EventHandler ColorChanged;
@@ -55,7 +61,10 @@ namespace Infragistics.Win.UltraWinEditors
             base.OnPaint(e);
             using (SolidBrush brush = new SolidBrush(this.Color.IsEmpty ? this.BackColor : this.Color))
                 e.Graphics.FillRectangle(brush, this.ClientRectangle);
-            e.Graphics.DrawRectangle(SystemPens.ControlDark, 0, 0, this.Width - 1, this.Height - 1);
+            if (StyleLook.IsDefault(this.DisplayStyle))
+                e.Graphics.DrawRectangle(SystemPens.ControlDark, 0, 0, this.Width - 1, this.Height - 1);
+            else
+                StyleLook.DrawFrame(e.Graphics, this.ClientRectangle, this.DisplayStyle);
         }
 
         /// <summary>A click picks a colour in the colour dialog.</summary>

@@ -157,16 +157,31 @@ namespace Infragistics.Win.UltraWinEditors
 		public event ItemNotInListEventHandler ItemNotInList;
 
 		/// <summary>Where the list limits the value, text that no item shows raises ItemNotInList (with the value of the selected item)
-		/// before the Validating event.</summary>
+		/// before the Validating event; then, where the handler sets RetainFocus, the validation is cancelled (the focus stays on
+		/// the text), else the editor goes back to the item of that last valid value.</summary>
 		protected override void OnValidating(CancelEventArgs e)
 		{
-			if (this.LimitToList && this.ItemNotInList != null && !string.IsNullOrEmpty(this.Text))
+			if (this.LimitToList && !string.IsNullOrEmpty(this.Text))
 			{
 				bool inList = false;
 				foreach (ValueListItem item in this.items)
 					inList |= string.Equals(item.DisplayText, this.Text, StringComparison.CurrentCultureIgnoreCase);
 				if (!inList)
-					this.ItemNotInList(this, new ValidationErrorEventArgs { Control = this, InvalidText = this.Text, LastValidValue = this.lastItemValue });
+				{
+					ValidationErrorEventArgs notInList = new ValidationErrorEventArgs { Control = this, InvalidText = this.Text, LastValidValue = this.lastItemValue };
+					if (this.ItemNotInList != null)
+						this.ItemNotInList(this, notInList);
+					if (notInList.RetainFocus)
+					{
+						e.Cancel = true;
+						return;
+					}
+					int valid = -1;
+					for (int i = 0; i < this.items.Count && valid < 0; i++)
+						if (object.Equals(this.items[i].DataValue, notInList.LastValidValue))
+							valid = i;
+					this.Select(valid);
+				}
 			}
 			base.OnValidating(e);
 		}
@@ -283,8 +298,26 @@ namespace Infragistics.Win.UltraWinEditors
 		private Appearance itemAppearance;
 		public Infragistics.Win.AutoSuggestFilterMode AutoSuggestFilterMode { get; set; }
 
-		public ButtonDisplayStyle DropDownButtonDisplayStyle { get; set; }
-		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
+		/// <summary>When the drop-down button shows: always, only while the mouse is over the editor (or it has the focus), or never.</summary>
+		public ButtonDisplayStyle DropDownButtonDisplayStyle
+		{
+			get { return this.dropDownButtonDisplayStyle; }
+			set
+			{
+				this.dropDownButtonDisplayStyle = value;
+				DropDownButtonCover.Apply(this, value);
+			}
+		}
+
+		private ButtonDisplayStyle dropDownButtonDisplayStyle;
+
+		/// <summary>The editor's look: each style draws its own back colour and border (StyleLook).</summary>
+		public EmbeddableElementDisplayStyle DisplayStyle
+		{
+			get { return this.displayStyle; }
+			set { this.displayStyle = value; Infragistics.Win.StyleLook.Apply(this, value); }
+		}
+		private EmbeddableElementDisplayStyle displayStyle;
 
 		/// <summary>The editor's main element (the stand-in has no element tree).</summary>
 		public UIElement UIElement
@@ -334,7 +367,7 @@ namespace Infragistics.Win.UltraWinEditors
 			{
 				int index = -1;
 				for (int i = 0; i < this.items.Count && index < 0; i++)
-					if (object.Equals(this.items[i].DataValue, value))
+					if (object.Equals(this.items[i].DataValue, value) || SameEnumNumber(this.items[i].DataValue, value))
 						index = i;
 				// A value no item holds shows as its text, as typed text does.
 				if (index < 0 && value != null && !(value is DBNull) && !this.ShowsCheckBoxes)
@@ -342,6 +375,13 @@ namespace Infragistics.Win.UltraWinEditors
 				else
 					this.Select(index);
 			}
+		}
+
+		/// <summary>Whether an enum item and a plain number stand for the same value (077 sets a number to a combo of enum values).</summary>
+		private static bool SameEnumNumber(object item, object value)
+		{
+			return item is Enum && value != null && !(value is Enum) && value is IConvertible && Type.GetTypeCode(value.GetType()) >= TypeCode.SByte && Type.GetTypeCode(value.GetType()) <= TypeCode.UInt64
+				&& Convert.ToInt64(item) == Convert.ToInt64(value);
 		}
 
 		/// <summary>Setting the text selects the item showing that text (with check boxes: checks it alone).</summary>

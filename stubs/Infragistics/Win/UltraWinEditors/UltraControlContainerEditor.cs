@@ -22,7 +22,8 @@ namespace Infragistics.Win.UltraWinEditors
 		private Control renderingControl;
 		private Control editHost;
 		private Rectangle editBounds;
-		private Infragistics.Win.UltraWinGrid.UltraGridCell editCell;
+		private System.Action<object> commitEdit;
+		private System.Func<object> editedValue;
 
 		/// <summary>The control hosted in a cell while it is edited; the editor keeps it off its form otherwise.</summary>
 		public Control EditingControl
@@ -103,6 +104,12 @@ namespace Infragistics.Win.UltraWinEditors
 		/// <summary>Hosts the editing control over the cell with the cell's value (clicking it where EnterEditModeAndClick is set); a press elsewhere on the host or a wheel turn ends the edit.</summary>
 		internal void EditCell(Control host, Rectangle bounds, Infragistics.Win.UltraWinGrid.UltraGridCell cell)
 		{
+			this.EditCell(host, bounds, cell.Value, cell.Text, value => { if (!Equals(value, cell.Value)) cell.Value = value; });
+		}
+
+		/// <summary>Hosts the editing control over a cell of the host showing the value and text; the value edited goes to commit when the edit ends.</summary>
+		internal void EditCell(Control host, Rectangle bounds, object cellValue, string cellText, System.Action<object> commit)
+		{
 			this.EndEdit();
 			if (this.editHost != host)
 			{
@@ -116,8 +123,10 @@ namespace Infragistics.Win.UltraWinEditors
 				host.MouseWheel += this.OnHostMouseWheel;
 			}
 			this.editBounds = bounds;
-			this.editCell = cell;
-			SetValue(this.editingControl, this.EditingControlPropertyName, cell.Value, cell.Text);
+			string propertyName = this.EditingPropertyName;
+			this.commitEdit = commit;
+			this.editedValue = () => string.IsNullOrEmpty(propertyName) ? this.editingControl.Text : TypeDescriptor.GetProperties(this.editingControl)[propertyName].GetValue(this.editingControl);
+			SetValue(this.editingControl, propertyName, cellValue, cellText);
 			// At its designed height (if that is more), placed as DrawCell shows a control: centred on the cell, or from its top.
 			int height = System.Math.Max(bounds.Height, this.editingControl.Height);
 			this.editingControl.Bounds = new Rectangle(bounds.X, bounds.Y - (height > 2 * bounds.Height ? 0 : (height - bounds.Height) / 2), bounds.Width, height);
@@ -131,20 +140,28 @@ namespace Infragistics.Win.UltraWinEditors
 				button.PerformClick();
 		}
 
-		/// <summary>Hides the editing control; a value it edits through EditingControlPropertyName goes back to the cell.</summary>
+		/// <summary>The property the editing control edits the value in: EditingControlPropertyName, else its Value property where it has one (else its text is edited).</summary>
+		private string EditingPropertyName
+		{
+			get
+			{
+				if (string.IsNullOrEmpty(this.EditingControlPropertyName) && TypeDescriptor.GetProperties(this.editingControl)["Value"] != null)
+					return "Value";
+				return this.EditingControlPropertyName;
+			}
+		}
+
+		/// <summary>Ends the edit: the edited value goes back to the cell (where the control edits a property, not just its text) and the control is hidden.</summary>
 		private void EndEdit()
 		{
-			if (this.editCell == null)
+			if (this.commitEdit == null)
 				return;
-			Infragistics.Win.UltraWinGrid.UltraGridCell cell = this.editCell;
-			this.editCell = null;
+			System.Action<object> commit = this.commitEdit;
+			this.commitEdit = null;
+			object value = this.editedValue();
 			this.editingControl.Visible = false;
-			if (!string.IsNullOrEmpty(this.EditingControlPropertyName))
-			{
-				object value = TypeDescriptor.GetProperties(this.editingControl)[this.EditingControlPropertyName].GetValue(this.editingControl);
-				if (!Equals(value, cell.Value))
-					cell.Value = value;
-			}
+			if (!string.IsNullOrEmpty(this.EditingPropertyName))
+				commit(value);
 		}
 
 		private void OnHostMouseDown(object sender, MouseEventArgs e)
@@ -163,7 +180,7 @@ namespace Infragistics.Win.UltraWinEditors
 			if (string.IsNullOrEmpty(propertyName))
 				control.Text = text;
 			else
-				TypeDescriptor.GetProperties(control)[propertyName].SetValue(control, value);
+				TypeDescriptor.GetProperties(control)[propertyName].SetValue(control, value == System.DBNull.Value ? null : value);
 		}
 
 		public void BeginInit()

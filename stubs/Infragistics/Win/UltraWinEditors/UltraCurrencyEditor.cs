@@ -9,9 +9,22 @@ namespace Infragistics.Win.UltraWinEditors
 	{
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
-		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
+		/// <summary>The editor's look: each style draws its own back colour and border (StyleLook).</summary>
+		public EmbeddableElementDisplayStyle DisplayStyle
+		{
+			get { return this.displayStyle; }
+			set { this.displayStyle = value; Infragistics.Win.StyleLook.Apply(this, value); }
+		}
+		private EmbeddableElementDisplayStyle displayStyle;
 		public DefaultableBoolean UseOsThemes { get; set; }
-		public UIElementButtonStyle ButtonStyle { get; set; }
+		private UIElementButtonStyle buttonStyle;
+
+		/// <summary>The look of the editor's spin buttons (StyleLook).</summary>
+		public UIElementButtonStyle ButtonStyle
+		{
+			get { return this.buttonStyle; }
+			set { this.buttonStyle = value; StyleLook.ApplyButtons(this, value); }
+		}
 		private ButtonDisplayStyle spinButtonDisplayStyle = ButtonDisplayStyle.Never;
 		private ButtonAlignment spinButtonAlignment = ButtonAlignment.Right;
 
@@ -191,7 +204,17 @@ namespace Infragistics.Win.UltraWinEditors
 				if (this.maskEditor == null)
 				{
 					this.maskEditor = new EditorWithMask();
-					this.maskEditor.Host(this, () => this.Value, v => this.Value = v == null || v is System.DBNull ? 0m : System.Convert.ToDecimal(v));
+					// Text that is no amount (a calculator's error) shows in the box and leaves the amount, as typed text does.
+					decimal amount;
+					this.maskEditor.Host(this, () => this.Value, v =>
+					{
+						if (!(v is string))
+							this.Value = v == null || v is System.DBNull ? 0m : System.Convert.ToDecimal(v);
+						else if (decimal.TryParse((string)v, System.Globalization.NumberStyles.Currency, System.Globalization.CultureInfo.CurrentCulture, out amount))
+							this.Value = amount;
+						else
+							this.Text = (string)v;
+					});
 				}
 				return this.maskEditor;
 			}

@@ -180,8 +180,29 @@ namespace Infragistics.Win.UltraWinEditors
 		public ButtonDisplayStyle DropDownButtonDisplayStyle { get; set; }
 		public Infragistics.Win.DropDownStyle DropDownStyle { get; set; }
 		public DateTimeIncrement SpinIncrement { get; set; }
-		public string MaskInput { get; set; }
-		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
+		private string maskInput;
+
+		/// <summary>The mask the date shows in ({LOC}: in the culture's order and separators); one without date parts leaves the picker's format.</summary>
+		public string MaskInput
+		{
+			get { return this.maskInput; }
+			set
+			{
+				this.maskInput = value;
+				string format = DateMask.ToFormat(value);
+				if (format == null)
+					return;
+				this.CustomFormat = format;
+				this.Format = DateTimePickerFormat.Custom;
+			}
+		}
+		/// <summary>The editor's look: each style draws its own back colour and border (StyleLook).</summary>
+		public EmbeddableElementDisplayStyle DisplayStyle
+		{
+			get { return this.displayStyle; }
+			set { this.displayStyle = value; Infragistics.Win.StyleLook.Apply(this, value); }
+		}
+		private EmbeddableElementDisplayStyle displayStyle;
 
 		/// <summary>The editor buttons show on the control once it is made.</summary>
 		protected override void OnHandleCreated(EventArgs e)

@@ -129,7 +129,13 @@ namespace Infragistics.Win.UltraWinEditors
 			get { return this.Increment; }
 			set { this.Increment = Convert.ToDecimal(value); }
 		}
-		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
+		/// <summary>The editor's look: each style draws its own back colour and border (StyleLook).</summary>
+		public EmbeddableElementDisplayStyle DisplayStyle
+		{
+			get { return this.displayStyle; }
+			set { this.displayStyle = value; Infragistics.Win.StyleLook.Apply(this, value); }
+		}
+		private EmbeddableElementDisplayStyle displayStyle;
 
 		void ISupportInitialize.BeginInit()
 		{

@@ -38,7 +38,13 @@ namespace Infragistics.Win.UltraWinEditors
 		public bool UseAppStyling { get; set; } = true;
 		public TextRenderingMode TextRenderingMode { get; set; }
 		public DefaultableBoolean UseOsThemes { get; set; }
-		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
+		/// <summary>The editor's look: each style draws its own back colour and border (StyleLook).</summary>
+		public EmbeddableElementDisplayStyle DisplayStyle
+		{
+			get { return this.displayStyle; }
+			set { this.displayStyle = value; Infragistics.Win.StyleLook.Apply(this, value); }
+		}
+		private EmbeddableElementDisplayStyle displayStyle;
 		public IUIElementCreationFilter CreationFilter { get; set; }
 		public bool AlwaysInEditMode { get; set; }
 		public bool ShowOverflowIndicator { get; set; }

@@ -123,7 +123,13 @@ namespace Infragistics.Win.UltraWinEditors
 		public TimeSpan MaxValue { get; set; } = TimeSpan.MaxValue;
 		public new Infragistics.Win.UIElementBorderStyle BorderStyle { get; set; }
 		public Infragistics.Win.DefaultableBoolean UseOsThemes { get; set; }
-		public Infragistics.Win.EmbeddableElementDisplayStyle DisplayStyle { get; set; }
+		/// <summary>The editor's look: each style draws its own back colour and border (StyleLook).</summary>
+		public Infragistics.Win.EmbeddableElementDisplayStyle DisplayStyle
+		{
+			get { return this.displayStyle; }
+			set { this.displayStyle = value; Infragistics.Win.StyleLook.Apply(this, value); }
+		}
+		private Infragistics.Win.EmbeddableElementDisplayStyle displayStyle;
 		private Infragistics.Win.ButtonAlignment spinButtonAlignment;
 		private bool spinButtonVisible;
 

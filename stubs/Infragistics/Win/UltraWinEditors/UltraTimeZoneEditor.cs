@@ -16,7 +16,13 @@ namespace Infragistics.Win.UltraWinEditors
 			base.OnHandleCreated(e);
 			EditorButtonStrip.Show(this, this.ButtonsLeft, this.ButtonsRight, SystemInformation.VerticalScrollBarWidth);
 		}
-		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
+		/// <summary>The editor's look: each style draws its own back colour and border (StyleLook).</summary>
+		public EmbeddableElementDisplayStyle DisplayStyle
+		{
+			get { return this.displayStyle; }
+			set { this.displayStyle = value; Infragistics.Win.StyleLook.Apply(this, value); }
+		}
+		private EmbeddableElementDisplayStyle displayStyle;
 		private readonly TimeZoneEditor editor = new TimeZoneEditor();
 
 		public UltraTimeZoneEditor()

@@ -3,8 +3,9 @@ namespace Infragistics.Win.UltraWinExplorerBar
 {
 	public enum NavigationPaneExpansionMode
 	{
-		OnButtonClick,
 		OnSizeChanged,
+		// 055's VB menu control sets 1 where its C# twin in 371 names OnButtonClick.
+		OnButtonClick,
 		OnButtonClickOrSizeChanged
 	}
 }

@@ -20,6 +20,41 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		{
 			this.groups = new UltraExplorerBarGroupsCollection(this);
 			this.SetStyle(ControlStyles.ResizeRedraw, true);
+			this.itemScrollBar.ValueChanged += (sender, e) => this.Invalidate();
+			this.Controls.Add(this.itemScrollBar);
+		}
+
+		/// <summary>Scrolls the selected group's items where they don't all fit its area.</summary>
+		private readonly VScrollBar itemScrollBar = new VScrollBar { Visible = false };
+
+		/// <summary>Shows the item scroll bar at the right of the items' area while the selected group's items are higher than it.</summary>
+		private void UpdateItemScroll()
+		{
+			UltraExplorerBarGroup selected = this.SelectedGroup;
+			Rectangle area = this.ContentBounds;
+			int needed = selected != null && !selected.HasContainer ? selected.Items.Count * ItemHeight + 8 : 0;
+			bool scroll = area.Height > 0 && needed > area.Height;
+			if (scroll)
+			{
+				int width = SystemInformation.VerticalScrollBarWidth;
+				Rectangle bounds = new Rectangle(area.Right - width, area.Y, width, area.Height);
+				if (this.itemScrollBar.Bounds != bounds)
+					this.itemScrollBar.Bounds = bounds;
+				this.itemScrollBar.Maximum = needed - 1;
+				this.itemScrollBar.LargeChange = area.Height;
+				this.itemScrollBar.SmallChange = ItemHeight;
+				this.itemScrollBar.Value = Math.Min(this.itemScrollBar.Value, needed - area.Height);
+			}
+			else
+				this.itemScrollBar.Value = 0;
+			this.itemScrollBar.Visible = scroll;
+		}
+
+		protected override void OnMouseWheel(MouseEventArgs e)
+		{
+			base.OnMouseWheel(e);
+			if (this.itemScrollBar.Visible)
+				this.itemScrollBar.Value = Math.Max(0, Math.Min(this.itemScrollBar.Maximum - this.itemScrollBar.LargeChange + 1, this.itemScrollBar.Value - e.Delta / 120 * 3 * ItemHeight));
 		}
 
 		public UltraExplorerBarGroupsCollection Groups
@@ -378,6 +413,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 				if (shown)
 					container.Bounds = area;
 			}
+			this.UpdateItemScroll();
 		}
 
 		protected override void OnPaint(PaintEventArgs e)
@@ -394,8 +430,10 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			UltraExplorerBarGroup selected = this.SelectedGroup;
 			if (selected != null && !selected.HasContainer)
 			{
+				this.UpdateItemScroll();
+				e.Graphics.SetClip(this.ContentBounds);
 				for (int i = 0; i < selected.Items.Count; i++)
-					TextRenderer.DrawText(e.Graphics, selected.Items[i].Text ?? selected.Items[i].Key, this.Font, this.GetItemBounds(i), this.ForeColor, TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
+					this.DrawItem(e.Graphics, selected.Items[i], this.GetItemBounds(i));
 				// The active item shows a focus rectangle while the bar has focus, unless the draw filter takes over the focus phase.
 				int active = this.activeItem == null ? -1 : selected.Items.IndexOf(this.activeItem);
 				if (this.Focused && active >= 0)
@@ -405,6 +443,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 					if (this.DrawFilter == null || (this.DrawFilter.GetPhasesToFilter(ref drawParams) & DrawPhase.BeforeDrawFocus) == 0 || !this.DrawFilter.DrawElement(DrawPhase.BeforeDrawFocus, ref drawParams))
 						ControlPaint.DrawFocusRectangle(e.Graphics, Rectangle.Inflate(focus, -2, -2));
 				}
+				e.Graphics.ResetClip();
 			}
 			// The navigation pane's quick customize button, while its element is there (a creation filter may remove it).
 			UltraExplorerBarUIElement main = this.UIElement;
@@ -412,6 +451,29 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			UIElement button = main.GetDescendant(typeof(NavigationOverflowQuickCustomizeButtonUIElement));
 			if (button != null)
 				ControlPaint.DrawComboButton(e.Graphics, button.Rect, ButtonState.Normal);
+		}
+
+		/// <summary>An item's line: a separator as a line across it; else, after its indent, its image and its text in its resolved appearance's colour and font.</summary>
+		private void DrawItem(Graphics graphics, UltraExplorerBarItem item, Rectangle bounds)
+		{
+			if (item.SettingsResolved.Style == ItemStyle.Separator)
+			{
+				int y = bounds.Y + bounds.Height / 2;
+				graphics.DrawLine(SystemPens.ControlDark, bounds.X, y, bounds.Right - 4, y);
+				return;
+			}
+			AppearanceData look = new AppearanceData();
+			AppearancePropFlags wanted = AppearancePropFlags.ForeColor | AppearancePropFlags.FontData | AppearancePropFlags.Image;
+			item.ResolveAppearance(ref look, ref wanted, item == this.activeItem, item.Checked, false, false);
+			Rectangle text = Rectangle.FromLTRB(Math.Min(bounds.Right, bounds.X + Math.Max(0, item.Settings.Indent)), bounds.Y, bounds.Right, bounds.Bottom);
+			Image image = look.Image as Image;
+			if (image != null)
+			{
+				graphics.DrawImage(image, text.X, text.Y + (text.Height - 16) / 2, 16, 16);
+				text = Rectangle.FromLTRB(Math.Min(text.Right, text.X + 20), text.Y, text.Right, text.Bottom);
+			}
+			using (Font font = look.CreateFont(this.Font))
+				TextRenderer.DrawText(graphics, item.Text ?? item.Key, font ?? this.Font, text, look.ForeColor.IsEmpty ? this.ForeColor : look.ForeColor, TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
 		}
 
 		protected override void OnGotFocus(EventArgs e)
@@ -432,10 +494,12 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 22); }
 		}
 
-		/// <summary>The line of the selected group's item (a group without a container lists its items from the top).</summary>
+		/// <summary>The line of the selected group's item (a group without a container lists its items from the top, less what they are scrolled by).</summary>
 		private Rectangle GetItemBounds(int index)
 		{
-			return new Rectangle(8, this.ContentBounds.Y + index * ItemHeight + 4, Math.Max(0, this.ClientSize.Width - 8), ItemHeight);
+			int scrolled = this.itemScrollBar.Visible ? this.itemScrollBar.Value : 0;
+			int width = this.ClientSize.Width - 8 - (this.itemScrollBar.Visible ? this.itemScrollBar.Width : 0);
+			return new Rectangle(8, this.ContentBounds.Y + index * ItemHeight + 4 - scrolled, Math.Max(0, width), ItemHeight);
 		}
 
 		protected override void OnMouseDown(MouseEventArgs e)
@@ -454,7 +518,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 				return;
 			for (int i = 0; i < selected.Items.Count; i++)
 			{
-				if (!this.GetItemBounds(i).Contains(e.Location))
+				if (!this.GetItemBounds(i).Contains(e.Location) || !this.ContentBounds.Contains(e.Location))
 					continue;
 				this.ActiveItem = selected.Items[i];
 				if (this.ItemClick != null)

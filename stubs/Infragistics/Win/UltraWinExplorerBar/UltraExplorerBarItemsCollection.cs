@@ -12,6 +12,20 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		{
 			item.Group = this.Group;
 			base.InsertItem(index, item);
+			this.OnItemsChanged();
+		}
+
+		protected override void RemoveItem(int index)
+		{
+			base.RemoveItem(index);
+			this.OnItemsChanged();
+		}
+
+		/// <summary>The bar lays its items out again (a scroll bar for those that don't fit).</summary>
+		private void OnItemsChanged()
+		{
+			if (this.Group != null && this.Group.Bar != null)
+				this.Group.Bar.OnGroupsChanged();
 		}
 
 		/// <summary>Adds a new item (ItemAdding can cancel it; ItemAdded follows); null when cancelled.</summary>

@@ -12,7 +12,15 @@ namespace Infragistics.Win.UltraWinForm
             this.owner = owner;
         }
 
-        public FormDisplayStyle FormDisplayStyle { get; set; }
+        private FormDisplayStyle formDisplayStyle;
+        private UltraFormStyle style;
+
+        /// <summary>How the caption and border are laid out (StyleLook); the dock areas draw again.</summary>
+        public FormDisplayStyle FormDisplayStyle
+        {
+            get { return formDisplayStyle; }
+            set { formDisplayStyle = value; owner.RedrawDockAreas(); }
+        }
 
         private Appearance captionAreaAppearance;
         private Appearance captionAreaActiveAppearance;
@@ -39,7 +47,13 @@ namespace Infragistics.Win.UltraWinForm
 
         /// <summary>The appearances of the caption's buttons.</summary>
         public CaptionButtonsAppearances CaptionButtonsAppearances { get; } = new CaptionButtonsAppearances();
-        public UltraFormStyle Style { get; set; }
+
+        /// <summary>The colours of the caption and border (StyleLook); the dock areas draw again.</summary>
+        public UltraFormStyle Style
+        {
+            get { return style; }
+            set { style = value; owner.RedrawDockAreas(); }
+        }
 
         private string caption;
 

@@ -21,6 +21,16 @@ namespace Infragistics.Win.UltraWinForm
         public FormStyleSettings FormStyleSettings { get; set; }
         public DefaultableBoolean UseOsThemes { get; set; }
 
+        /// <summary>The form's dock areas of this manager draw again (a style setting changed).</summary>
+        internal void RedrawDockAreas()
+        {
+            if (Form == null)
+                return;
+            foreach (Control control in Form.Controls)
+                if (control is UltraFormDockArea && ((UltraFormDockArea)control).FormManager == this)
+                    control.Invalidate();
+        }
+
         public void BeginInit() { }
         public void EndInit() { }
     }

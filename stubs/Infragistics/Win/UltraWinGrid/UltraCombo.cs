@@ -49,6 +49,9 @@ namespace Infragistics.Win.UltraWinGrid
 					this.checkedListSettings = new CheckedListSettings();
 					this.checkedListSettings.Changed = id =>
 					{
+						// A new separator (or value source) lists the checked rows anew.
+						if (this.ChecksMakeValue)
+							this.Text = this.CheckedText();
 						if (this.PropertyChanged != null)
 							this.PropertyChanged(this, new Infragistics.Win.PropertyChangedEventArgs(new Infragistics.Shared.PropChangeInfo(this, PropertyIds.CheckedListSettings, new Infragistics.Shared.PropChangeInfo(this.checkedListSettings, id))));
 					};
@@ -77,11 +80,17 @@ namespace Infragistics.Win.UltraWinGrid
 			row.Cells[member].Value = checkState == System.Windows.Forms.CheckState.Checked;
 			// While the checks make the value, the text lists the checked rows.
 			if (this.ChecksMakeValue)
-				this.Text = string.Join(this.CheckedListSettings.ListSeparatorResolved, System.Linq.Enumerable.Select(System.Linq.Enumerable.Where(System.Linq.Enumerable.Range(0, this.Rows.Count), i => this.GetCheckState(i) == System.Windows.Forms.CheckState.Checked), i => this.RowText(this.Rows[i])));
+				this.Text = this.CheckedText();
 			if (this.CheckStateChanged != null)
 				this.CheckStateChanged(this, new Infragistics.Win.EditorCheckedListSettings.CheckStateChangedEventArgs(row));
 			if (this.ChecksMakeValue && this.ValueChanged != null)
 				this.ValueChanged(this, EventArgs.Empty);
+		}
+
+		/// <summary>The checked rows' texts, between them the list separator.</summary>
+		private string CheckedText()
+		{
+			return string.Join(this.CheckedListSettings.ListSeparatorResolved, System.Linq.Enumerable.Select(System.Linq.Enumerable.Where(System.Linq.Enumerable.Range(0, this.Rows.Count), i => this.GetCheckState(i) == System.Windows.Forms.CheckState.Checked), i => this.RowText(this.Rows[i])));
 		}
 
 		/// <summary>Whether the value is the list of the checked rows' values.</summary>
@@ -298,7 +307,7 @@ namespace Infragistics.Win.UltraWinGrid
 			System.Drawing.Rectangle box = new System.Drawing.Rectangle(0, 0, this.Width - 1, this.Height - 1);
 			e.Graphics.FillRectangle(System.Drawing.SystemBrushes.Window, box);
 			e.Graphics.DrawRectangle(System.Drawing.SystemPens.ControlDark, box);
-			System.Windows.Forms.TextRenderer.DrawText(e.Graphics, this.Text, this.Font, new System.Drawing.Rectangle(2, 0, this.Width - button - 3, this.Height), this.ForeColor, System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.Left | System.Windows.Forms.TextFormatFlags.NoPadding);
+			System.Windows.Forms.TextRenderer.DrawText(e.Graphics, this.Text, this.Font, new System.Drawing.Rectangle(2, 0, this.Width - button - 3, this.Height), this.ForeColor, System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.Left | System.Windows.Forms.TextFormatFlags.NoPadding | System.Windows.Forms.TextFormatFlags.SingleLine | System.Windows.Forms.TextFormatFlags.EndEllipsis);
 			string text = this.Text ?? string.Empty;
 			int from = this.allSelected ? 0 : this.typedLength;
 			if (this.Focused && from < text.Length)

@@ -67,8 +67,19 @@ namespace Infragistics.Win.UltraWinGrid
 			if (this.list != null)
 			{
 				UltraGridBand band = this.displayLayout.Bands[0];
-				foreach (PropertyDescriptor property in System.Windows.Forms.ListBindingHelper.GetListItemProperties(this.list))
-					if (!band.Columns.Exists(property.Name))
+				// A column kept from an earlier binding reads the field of the new list; one bound to a field the new list lacks goes.
+				PropertyDescriptorCollection properties = System.Windows.Forms.ListBindingHelper.GetListItemProperties(this.list);
+				System.Collections.Generic.List<UltraGridColumn> kept = new System.Collections.Generic.List<UltraGridColumn>();
+				foreach (UltraGridColumn column in band.Columns)
+					if (column.Property == null || column.IsDesignerColumn || properties.Find(column.Key, false) != null)
+						kept.Add(column);
+				band.Columns.Clear();
+				foreach (UltraGridColumn column in kept)
+					band.Columns.Add(column);
+				foreach (PropertyDescriptor property in properties)
+					if (band.Columns.Exists(property.Name))
+						band.Columns[property.Name].Property = property;
+					else
 						band.Columns.Add(new UltraGridColumn(band, property.Name, property));
 				// The layout is initialized (unbound columns may be added), then each row (their values may be set).
 				if (this.InitializeLayout != null)

@@ -69,7 +69,7 @@ namespace Infragistics.Win.UltraWinGrid
 				return false;
 			if (index > 0 && lines[index - 1] is AddNewBox)
 				return true;
-			int top = index * this.LineHeight - this.scrollOffset;
+			int top = this.LineTop(index);
 			AddNewBox settings = this.displayLayout.AddNewBox;
 			Rectangle box = new Rectangle(0, top, this.RowsAreaWidth, lines.Count(l => l is AddNewBox) * this.LineHeight);
 			using (Brush brush = new SolidBrush(settings.Appearance.BackColor.IsEmpty ? SystemColors.ControlDark : settings.Appearance.BackColor))
@@ -94,7 +94,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (!(this.GetLineAt(point, out y) is AddNewBox))
 				return false;
 			List<object> lines = this.GetLines();
-			int top = lines.IndexOf(this.displayLayout.AddNewBox) * this.LineHeight - this.scrollOffset;
+			int top = this.LineTop(lines.IndexOf(this.displayLayout.AddNewBox));
 			KeyValuePair<UltraGridBand, Rectangle> button = this.AddNewBoxButtons(top).FirstOrDefault(b => b.Value.Contains(point));
 			if (button.Key != null && this.CanAddFromAddNewBox(button.Key))
 			{

@@ -49,7 +49,7 @@ namespace Infragistics.Win.UltraWinGrid
 			top = 0;
 			UltraGridCardArea area = lines.OfType<UltraGridCardArea>().FirstOrDefault(a => a.CardRows.Contains(row));
 			if (area != null)
-				top = lines.IndexOf(area) * this.LineHeight - this.scrollOffset;
+				top = this.LineTop(lines.IndexOf(area));
 			return area;
 		}
 
@@ -88,11 +88,11 @@ namespace Infragistics.Win.UltraWinGrid
 			card = null;
 			top = 0;
 			List<object> lines = this.GetLines();
-			int index = point.Y + this.scrollOffset < 0 ? -1 : (point.Y + this.scrollOffset) / this.LineHeight;
+			int index = this.LineIndexAt(point.Y);
 			UltraGridCardArea area = index >= 0 && index < lines.Count ? lines[index] as UltraGridCardArea : null;
 			if (area == null)
 				return null;
-			top = lines.IndexOf(area) * this.LineHeight - this.scrollOffset;
+			top = this.LineTop(lines.IndexOf(area));
 			int areaTop = top;
 			card = area.Cards.FirstOrDefault(c => Moved(c.Bounds, areaTop).Contains(point));
 			return area;
@@ -249,7 +249,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private void DrawCardArea(Graphics graphics, List<object> lines, int index)
 		{
 			UltraGridCardArea area = (UltraGridCardArea)lines[index];
-			int top = index * this.LineHeight - this.scrollOffset;
+			int top = this.LineTop(index);
 			if ((index > 0 && lines[index - 1] == area) || top > this.ClientSize.Height || top + area.Bounds.Height < 0)
 				return;
 			UltraGridBand band = area.Band;

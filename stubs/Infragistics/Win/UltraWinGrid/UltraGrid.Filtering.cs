@@ -201,7 +201,7 @@ namespace Infragistics.Win.UltraWinGrid
 			FilterOperatorLine line = lines[index] as FilterOperatorLine;
 			if (line == null)
 				return false;
-			int y = index * this.LineHeight - this.scrollOffset;
+			int y = this.LineTop(index);
 			Appearance appearance = this.displayLayout.Override.FilterOperatorAppearance;
 			using (Brush back = new SolidBrush(AppearanceBack(this.displayLayout.Override.FilterRowAppearance, SystemColors.Info)))
 				graphics.FillRectangle(back, this.RowIndent(line.Rows.Band), y, this.ClientSize.Width, this.LineHeight);

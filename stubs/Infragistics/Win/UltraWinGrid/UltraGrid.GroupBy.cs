@@ -125,7 +125,7 @@ namespace Infragistics.Win.UltraWinGrid
 			List<object> lines = this.GetLines();
 			for (int i = 0; i < lines.Count; i++)
 			{
-				int y = i * this.LineHeight - this.scrollOffset;
+				int y = this.LineTop(i);
 				UltraGridGroupByRow row = lines[i] as UltraGridGroupByRow;
 				if (row != null && y + this.LineHeight >= 0 && y <= this.ClientSize.Height)
 					gridElement.ChildElements.Add(this.GroupByRowElement(row, y));
@@ -135,7 +135,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Draws the group-by box (on its first line) or a group-by row; false for other lines.</summary>
 		private bool DrawGroupByLine(Graphics graphics, List<object> lines, int index)
 		{
-			int y = index * this.LineHeight - this.scrollOffset;
+			int y = this.LineTop(index);
 			if (lines[index] is GroupByBox)
 			{
 				if (index == 0 || !(lines[index - 1] is GroupByBox))
@@ -187,7 +187,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (!this.ShowsGroupByBox)
 				return Rectangle.Empty;
 			int lines = this.displayLayout.GroupByBox.Style == GroupByBoxStyle.Compact ? 1 : 2;
-			return new Rectangle(0, -this.scrollOffset, this.ClientSize.Width, lines * this.LineHeight);
+			return new Rectangle(0, this.LineTop(0), this.ClientSize.Width, lines * this.LineHeight);
 		}
 
 		/// <summary>The group-by columns of the bands in order, with their buttons' bounds in the box.</summary>

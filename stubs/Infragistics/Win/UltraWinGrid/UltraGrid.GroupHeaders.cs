@@ -77,7 +77,7 @@ namespace Infragistics.Win.UltraWinGrid
 			GroupHeaderLine line = lines[index] as GroupHeaderLine;
 			if (line == null)
 				return false;
-			int y = index * this.LineHeight - this.scrollOffset;
+			int y = this.LineTop(index);
 			bool collapsing = this.AllowsGroupCollapsing(line.Rows.Band);
 			foreach (KeyValuePair<UltraGridGroup, Rectangle> span in this.GetGroupBounds(line.Rows.Band, y))
 			{

@@ -105,11 +105,11 @@ namespace Infragistics.Win.UltraWinGrid
 					graphics.FillRectangle(brush, this.ClientRectangle);
 		}
 
-		/// <summary>The width of the band's row selectors: shown where the band's, else the layout's RowSelectors is True.</summary>
+		/// <summary>The width of the band's row selectors: shown unless the band's, else the layout's RowSelectors is False.</summary>
 		private int RowSelectorWidth(UltraGridBand band)
 		{
 			DefaultableBoolean show = band.Override.RowSelectors != DefaultableBoolean.Default ? band.Override.RowSelectors : this.displayLayout.Override.RowSelectors;
-			return show == DefaultableBoolean.True ? Infragistics.Win.Touch.UltraTouchProvider.Scale(this, BandIndent) : 0;
+			return show != DefaultableBoolean.False ? Infragistics.Win.Touch.UltraTouchProvider.Scale(this, BandIndent) : 0;
 		}
 
 		/// <summary>A row's selector left of its cells, in its selector appearance's back colour, marked where the row is active.</summary>
@@ -179,7 +179,7 @@ namespace Infragistics.Win.UltraWinGrid
 			List<object> lines = this.GetLines();
 			for (int i = 0; i < lines.Count; i++)
 			{
-				int y = i * this.LineHeight - this.scrollOffset;
+				int y = this.LineTop(i);
 				if (y + this.LineHeight < 0 || y > this.ClientSize.Height)
 					continue;
 				AutoPreviewLine preview = lines[i] as AutoPreviewLine;
@@ -227,8 +227,8 @@ namespace Infragistics.Win.UltraWinGrid
 					if (parent < 0)
 						continue;
 					int x = this.RowIndent(row.ParentRow.Band) - BandIndent + 7;
-					int top = parent * this.LineHeight - this.scrollOffset + this.LineHeight / 2 + 5;
-					int y = i * this.LineHeight - this.scrollOffset + this.LineHeight / 2;
+					int top = this.LineTop(parent) + this.LineHeight / 2 + 5;
+					int y = this.LineTop(i) + this.LineHeight / 2;
 					graphics.DrawLine(pen, x, top, x, y);
 					graphics.DrawLine(pen, x, y, this.RowIndent(row.Band) - BandIndent + 2, y);
 				}

@@ -43,9 +43,11 @@ namespace Infragistics.Win.UltraWinGrid
 			this.vScrollBar.Width = look != null && look.VerticalScrollBarWidth > 0 ? look.VerticalScrollBarWidth : Infragistics.Win.Touch.UltraTouchProvider.Scale(this, SystemInformation.VerticalScrollBarWidth);
 			if (needed)
 			{
+				// The bar scrolls the lines below those that stay in view, a page at a time.
+				int fixedHeight = this.fixedLineCount * this.LineHeight;
 				this.vScrollBar.SmallChange = this.LineHeight;
-				this.vScrollBar.LargeChange = Math.Max(1, this.RowsAreaHeight);
-				this.vScrollBar.Maximum = linesHeight - 1;
+				this.vScrollBar.LargeChange = Math.Max(1, this.RowsAreaHeight - fixedHeight);
+				this.vScrollBar.Maximum = linesHeight - fixedHeight - 1;
 				if (this.vScrollBar.Value != this.scrollOffset)
 					this.vScrollBar.Value = Math.Max(0, Math.Min(this.scrollOffset, this.vScrollBar.Maximum));
 			}

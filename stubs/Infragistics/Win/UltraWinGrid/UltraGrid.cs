@@ -156,6 +156,8 @@ namespace Infragistics.Win.UltraWinGrid
 				ColumnHeader header = bounds.Key as ColumnHeader;
 				if (header == null || !bounds.Value.Contains(point))
 					continue;
+				if (this.OnHeaderCheckBoxMouseDown(header, bounds.Value, point))
+					return;
 				if (this.AllowsRowSummaries(header.Band) && point.X >= bounds.Value.Right - this.LineHeight)
 				{
 					BeforeSummaryDialogEventArgs e = new BeforeSummaryDialogEventArgs(header.Column);
@@ -458,7 +460,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Adds a column for each field of the band's list items; a field holding a list becomes a child band.</summary>
 		private void AddColumns(UltraGridBand band, PropertyDescriptor[] listAccessors)
 		{
-			foreach (PropertyDescriptor property in ListBindingHelper.GetListItemProperties(this.list, listAccessors))
+			foreach (PropertyDescriptor property in this.GetListItemFields(listAccessors))
 			{
 				if (typeof(IList).IsAssignableFrom(property.PropertyType) && !property.PropertyType.IsArray)
 				{
@@ -675,7 +677,13 @@ namespace Infragistics.Win.UltraWinGrid
 			ErrorEventArgs e = new ErrorEventArgs(exception) { ErrorType = ErrorType.Data };
 			this.OnError(e);
 			if (!e.Cancel)
-				MessageBox.Show(this.FindForm(), "The value could not be saved: " + exception.Message, "Data Error", MessageBoxButtons.OK, MessageBoxIcon.Error);
+				this.ShowDataErrorMessage(exception);
+		}
+
+		/// <summary>The grid's own message for a value its cell refuses.</summary>
+		private void ShowDataErrorMessage(Exception exception)
+		{
+			MessageBox.Show(this.FindForm(), "The value could not be saved: " + exception.Message, "Data Error", MessageBoxButtons.OK, MessageBoxIcon.Error);
 		}
 
 		internal bool DeleteRow(UltraGridRow row)
@@ -792,12 +800,15 @@ namespace Infragistics.Win.UltraWinGrid
 			this.EndHeaderEdit(true);
 			this.DisplayLayout.ActiveHeader = header;
 			System.Windows.Forms.TextBox box = new System.Windows.Forms.TextBox();
-			box.Text = header.Caption;
+			box.Text = ShownCaption(header);
 			box.Bounds = new System.Drawing.Rectangle(0, 0, 200, 20);
 			// Over the header where the grid shows it.
 			foreach (KeyValuePair<HeaderBase, Rectangle> shown in this.GetHeaderBounds())
 				if (shown.Key == header && shown.Value.Width > 0)
 					box.Bounds = shown.Value;
+			Rectangle? bandOrGroupHeader = this.BandOrGroupHeaderRect(header);
+			if (bandOrGroupHeader.HasValue)
+				box.Bounds = bandOrGroupHeader.Value;
 			box.KeyDown += (s, e) =>
 			{
 				if (e.KeyCode == System.Windows.Forms.Keys.Enter)
@@ -1010,7 +1021,40 @@ namespace Infragistics.Win.UltraWinGrid
 			this.AddAddNewBoxLines(lines);
 			AddLines(this.rows, lines);
 			this.scrollOffset = Math.Max(0, Math.Min(this.scrollOffset, lines.Count * this.LineHeight - this.RowsAreaHeight));
+			// The top lines stay in view while the rows scroll under them (where they leave room for the rows).
+			this.fixedLineCount = 0;
+			while (this.fixedLineCount < lines.Count && this.StaysInView(lines[this.fixedLineCount]))
+				this.fixedLineCount++;
+			if (this.fixedLineCount * this.LineHeight >= this.RowsAreaHeight)
+				this.fixedLineCount = 0;
 			return lines;
+		}
+
+		/// <summary>How many of the top lines stay in view.</summary>
+		private int fixedLineCount;
+
+		/// <summary>Whether a top line stays in view: the group-by and add-new boxes, the top band's headers and filter row, an add row fixed on top.</summary>
+		private bool StaysInView(object line)
+		{
+			if (line is GroupByBox || line is AddNewBox || line == this.rows || line == this.rows.FilterRow)
+				return true;
+			if ((line is GroupHeaderLine || line is FilterOperatorLine || line is BandHeaderLine) && ((RowsLine)line).Rows == this.rows)
+				return true;
+			return line != null && (line == this.rows.TemplateAddRow || line == this.rows.AddRow) && this.GetAllowAddNew(this.rows.Band) == AllowAddNew.FixedAddRowOnTop;
+		}
+
+		/// <summary>The top of the line at the index: a line that stays in view at its place, the others scrolled.</summary>
+		private int LineTop(int index)
+		{
+			return index * this.LineHeight - (index < this.fixedLineCount ? 0 : this.scrollOffset);
+		}
+
+		/// <summary>The index of the line at y (-1 above the lines).</summary>
+		private int LineIndexAt(int y)
+		{
+			if (y >= 0 && y < this.fixedLineCount * this.LineHeight)
+				return y / this.LineHeight;
+			return y + this.scrollOffset < 0 ? -1 : (y + this.scrollOffset) / this.LineHeight;
 		}
 
 		private void AddLines(RowsCollection rows, List<object> lines)
@@ -1023,6 +1067,7 @@ namespace Infragistics.Win.UltraWinGrid
 			bool addRowOnTop = addNew == AllowAddNew.FixedAddRowOnTop || addNew == AllowAddNew.TemplateOnTop || addNew == AllowAddNew.TemplateOnTopWithTabRepeat;
 			if ((rows.Count == 0 && !addRow) || rows.Band.HiddenResolved || this.AddCardAreaLines(rows, lines))
 				return;
+			this.AddBandHeaderLine(rows, lines);
 			if (rows.Band.ColHeadersVisible)
 			{
 				this.AddGroupHeaderLine(rows, lines);
@@ -1135,9 +1180,9 @@ namespace Infragistics.Win.UltraWinGrid
 			List<object> lines = this.GetLines();
 			for (int i = 0; i < lines.Count; i++)
 			{
-				int y = i * this.LineHeight - this.scrollOffset;
+				int y = this.LineTop(i);
 				UltraGridRow row = lines[i] as UltraGridRow;
-				if (row == null || row.IsGroupByRow || y + this.LineHeight < 0 || y > this.ClientSize.Height)
+				if (row == null || row.IsGroupByRow || y + this.LineHeight < 0 || y > this.ClientSize.Height || (i >= this.fixedLineCount && y + this.LineHeight <= this.fixedLineCount * this.LineHeight))
 					continue;
 				shown.Add(new KeyValuePair<UltraGridRow, List<KeyValuePair<UltraGridColumn, Rectangle>>>(row, this.GetCellBounds(row.Band, y)));
 			}
@@ -1152,7 +1197,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (index < 0)
 				return this.GetCardRect(row, lines);
 			int indent = row is UltraGridGroupByRow ? this.GroupByRowLeft((UltraGridGroupByRow)row) : this.RowIndent(row.Band);
-			return new Rectangle(indent, index * this.LineHeight - this.scrollOffset, this.ClientSize.Width - indent, this.LineHeight);
+			return new Rectangle(indent, this.LineTop(index), this.ClientSize.Width - indent, this.LineHeight);
 		}
 
 		/// <summary>The bounds of the shown cell, or null when its row is not shown.</summary>
@@ -1162,7 +1207,7 @@ namespace Infragistics.Win.UltraWinGrid
 			int index = lines.IndexOf(cell.Row);
 			if (index < 0)
 				return this.GetCardCellRect(cell, lines);
-			foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(cell.Row.Band, index * this.LineHeight - this.scrollOffset))
+			foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(cell.Row.Band, this.LineTop(index)))
 				if (bounds.Key == cell.Column)
 					return bounds.Value;
 			return null;
@@ -1172,11 +1217,11 @@ namespace Infragistics.Win.UltraWinGrid
 		private UltraGridCell GetCellFromPoint(Point point)
 		{
 			List<object> lines = this.GetLines();
-			int index = point.Y + this.scrollOffset < 0 ? -1 : (point.Y + this.scrollOffset) / this.LineHeight;
+			int index = this.LineIndexAt(point.Y);
 			UltraGridRow row = index >= 0 && index < lines.Count ? lines[index] as UltraGridRow : null;
 			if (row == null || row.IsGroupByRow)
 				return this.GetCardCellAt(point);
-			foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(row.Band, index * this.LineHeight - this.scrollOffset))
+			foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(row.Band, this.LineTop(index)))
 			{
 				UltraGridCell cell = row.Cells[bounds.Key];
 				if (bounds.Value.Contains(point) && !cell.Hidden)
@@ -1195,7 +1240,7 @@ namespace Infragistics.Win.UltraWinGrid
 				RowsCollection captionRows = lines[i] as RowsCollection;
 				if (captionRows == null || IsNextHeaderLine(lines, i))
 					continue;
-				foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(captionRows.Band, i * this.LineHeight - this.scrollOffset))
+				foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(captionRows.Band, this.LineTop(i)))
 					headers.Add(new KeyValuePair<HeaderBase, Rectangle>(bounds.Key.Header, new Rectangle(bounds.Value.X, bounds.Value.Y, bounds.Value.Width, this.LineHeight * HeaderLineCount(lines, i))));
 			}
 			return headers;
@@ -1283,8 +1328,12 @@ namespace Infragistics.Win.UltraWinGrid
 			// The vertical scroll bar comes or goes before the columns are laid out beside it.
 			this.UpdateVerticalScrollBar(lines.Count * this.LineHeight);
 			TextFormatFlags flags = TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix;
+			Region clip = e.Graphics.Clip;
 			for (int i = 0; i < lines.Count; i++)
 			{
+				// The scrolled lines are drawn below the lines that stay in view.
+				if (i == this.fixedLineCount && i > 0)
+					e.Graphics.SetClip(new Rectangle(0, i * this.LineHeight, this.ClientSize.Width, Math.Max(0, this.ClientSize.Height - i * this.LineHeight)), System.Drawing.Drawing2D.CombineMode.Intersect);
 				if (lines[i] is UltraGridCardArea)
 				{
 					this.DrawCardArea(e.Graphics, lines, i);
@@ -1292,9 +1341,9 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 				if (this.DrawGroupByLine(e.Graphics, lines, i) || this.DrawAddNewBoxLine(e.Graphics, lines, i))
 					continue;
-				if (this.DrawFilterOperatorLine(e.Graphics, lines, i, flags) || this.DrawGroupHeaderLine(e.Graphics, lines, i, flags))
+				if (this.DrawFilterOperatorLine(e.Graphics, lines, i, flags) || this.DrawGroupHeaderLine(e.Graphics, lines, i, flags) || this.DrawBandHeaderLine(e.Graphics, lines, i, flags))
 					continue;
-				int y = i * this.LineHeight - this.scrollOffset;
+				int y = this.LineTop(i);
 				if (y + this.LineHeight < 0 || y > this.ClientSize.Height)
 					continue;
 				List<SummaryValue> summaryLine = lines[i] as List<SummaryValue>;
@@ -1367,12 +1416,26 @@ namespace Infragistics.Win.UltraWinGrid
 							headerFore = SystemColors.ControlText;
 						using (Brush back = new SolidBrush(headerBack))
 							e.Graphics.FillRectangle(back, cellBounds);
-						e.Graphics.DrawRectangle(SystemPens.ControlDark, cellBounds.X, cellBounds.Y, cellBounds.Width - 1, cellBounds.Height - 1);
+						// Themed (UseOsThemes not False) headers are edged flat, unthemed ones raised.
+						if (this.UseOsThemes == DefaultableBoolean.False)
+							ControlPaint.DrawBorder3D(e.Graphics, cellBounds, Border3DStyle.Raised);
+						else
+							e.Graphics.DrawRectangle(SystemPens.ControlDark, cellBounds.X, cellBounds.Y, cellBounds.Width - 1, cellBounds.Height - 1);
 						// A header shows its filter button (filter drop-down) and its sort indicator at its right end, left of the summary button.
 						Rectangle? filterButton = this.FilterButtonRect(bounds.Key, cellBounds);
 						int right = filterButton.HasValue ? filterButton.Value.Left - 2 : cellBounds.Right - (this.AllowsRowSummaries(band) ? this.LineHeight : 2);
 						if (filterButton.HasValue)
 							ControlPaint.DrawComboButton(e.Graphics, filterButton.Value, this.ColumnFiltersOf(captionRows)[bounds.Key].FilterConditions.Count > 0 ? ButtonState.Pushed : ButtonState.Normal);
+						// A header check box takes the caption's left (or its right end).
+						Rectangle? headerCheck = this.HeaderCheckBoxRect(bounds.Key, cellBounds);
+						if (headerCheck.HasValue)
+						{
+							this.DrawHeaderCheckBox(e.Graphics, bounds.Key.Header, captionRows, headerCheck.Value);
+							if (headerCheck.Value.X > cellBounds.X + 3)
+								right = headerCheck.Value.Left - 2;
+							else
+								textBounds.X = headerCheck.Value.Right + 3;
+						}
 						if (bounds.Key.SortIndicator == SortIndicator.Ascending || bounds.Key.SortIndicator == SortIndicator.Descending)
 						{
 							int middle = cellBounds.Y + cellBounds.Height / 2;
@@ -1408,6 +1471,13 @@ namespace Infragistics.Win.UltraWinGrid
 							e.Graphics.FillRectangle(back, cellBounds);
 					if (cell == this.activeCell)
 						ControlPaint.DrawFocusRectangle(e.Graphics, Rectangle.Inflate(cellBounds, -1, -1));
+					// An option set column's cells show the set's items.
+					Infragistics.Win.UltraWinEditors.UltraOptionSet optionSet = filterRow ? null : OptionSetOf(bounds.Key);
+					if (optionSet != null)
+					{
+						this.DrawOptionSet(e.Graphics, optionSet, cellBounds, cell.Value, highlighted ? (rowActive ? highlightFore : SystemColors.HighlightText) : this.ForeColor);
+						continue;
+					}
 					if (!filterRow && bounds.Key.Style != ColumnStyle.Button && cell.EditorResolved is CheckEditor)
 					{
 						// A check box column's cells show a check box.
@@ -1478,8 +1548,9 @@ namespace Infragistics.Win.UltraWinGrid
 					e.Graphics.DrawLine(SystemPens.ControlLight, this.RowIndent(band), y + this.LineHeight - 1, this.ClientSize.Width, y + this.LineHeight - 1);
 			}
 			this.DrawRowConnectors(e.Graphics, lines);
+			e.Graphics.Clip = clip;
 			this.DrawDataAreaFilter(e.Graphics);
-			this.DrawEmptyMessage(e.Graphics, lines.Count * this.LineHeight - this.scrollOffset);
+			this.DrawEmptyMessage(e.Graphics, this.LineTop(lines.Count));
 			this.UpdateHorizontalScrollBar();
 			this.UpdateVerticalScrollBar(lines.Count * this.LineHeight);
 		}
@@ -1539,6 +1610,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>A left press on a cell makes its row and the cell active, selects the cell where its band selects single cells, or its row where the layout's click selects single rows (raising BeforeSelectChange, whose cancel keeps the selection, then AfterSelectChange) and raises ClickCellButton for a button column; a left press on a column header goes to OnHeaderMouseDown.</summary>
 		protected override void OnMouseDown(MouseEventArgs e)
 		{
+			this.mouseDownPoint = e.Location;
 			this.mouseActivating = true;
 			this.Focus();
 			this.mouseActivating = false;
@@ -1814,8 +1886,8 @@ namespace Infragistics.Win.UltraWinGrid
 		private object GetLineAt(Point point, out int y)
 		{
 			List<object> lines = this.GetLines();
-			int index = point.Y + this.scrollOffset < 0 ? -1 : (point.Y + this.scrollOffset) / this.LineHeight;
-			y = index * this.LineHeight - this.scrollOffset;
+			int index = this.LineIndexAt(point.Y);
+			y = this.LineTop(index);
 			return index >= 0 && index < lines.Count ? lines[index] : null;
 		}
 
@@ -1838,6 +1910,8 @@ namespace Infragistics.Win.UltraWinGrid
 			Rectangle? bounds = this.GetCellRect(cell);
 			if (enter.Cancel || bounds == null)
 				return false;
+			if (!filterCell && OptionSetOf(cell.Column) != null)
+				return this.PickOptionSetItem(cell, OptionSetOf(cell.Column), bounds.Value);
 			if (!filterCell && cell.EditorResolved is CheckEditor)
 			{
 				object value = cell.Value;
@@ -2112,10 +2186,7 @@ namespace Infragistics.Win.UltraWinGrid
 			{
 				this.EndCellEdit(true);
 				if (e.KeyCode == Keys.Tab)
-				{
-					this.PerformAction(e.Shift ? UltraGridAction.PrevCellByTab : UltraGridAction.NextCellByTab);
-					this.BeginCellEdit(this.activeCell, null);
-				}
+					this.TabToCell(e.Shift);
 				else
 					this.MoveActiveRow(e.KeyCode == Keys.Down ? 1 : -1);
 			}
@@ -2123,6 +2194,15 @@ namespace Infragistics.Win.UltraWinGrid
 				return;
 			e.Handled = true;
 			e.SuppressKeyPress = true;
+		}
+
+		/// <summary>Tab moves to the next (Shift+Tab the previous) cell and edits it; a check box cell only becomes active (Space ticks it, Tab goes on).</summary>
+		private void TabToCell(bool back)
+		{
+			this.PerformAction(back ? UltraGridAction.PrevCellByTab : UltraGridAction.NextCellByTab);
+			if (this.activeCell != null && !(this.activeCell.EditorResolved is CheckEditor))
+				this.BeginCellEdit(this.activeCell, null);
+			this.Invalidate();
 		}
 
 		/// <summary>Ends edit mode: with commit the edited value goes to the cell (its text converted to the column's type; a text the type refuses raises Error and keeps the value), then AfterExitEditMode.</summary>
@@ -2173,7 +2253,7 @@ namespace Infragistics.Win.UltraWinGrid
 				if (commit && converted)
 					this.CommitCellValue(cell, newValue);
 				else if (commit)
-					this.OnError(new ErrorEventArgs(new FormatException("'" + control.Text + "' is not a valid " + cell.Column.DataType.Name + " for " + cell.Column.Key + ".")));
+					this.OnDataError(new FormatException("'" + control.Text + "' is not a valid " + cell.Column.DataType.Name + " for " + (cell.Column.Header.Caption ?? cell.Column.Key) + "."));
 				if (this.AfterExitEditMode != null)
 					this.AfterExitEditMode(this, EventArgs.Empty);
 				this.Invalidate();
@@ -2252,9 +2332,11 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 			catch (Exception exception)
 			{
-				if (exception is ArgumentException || exception is FormatException || exception is InvalidCastException || exception is System.Data.DataException)
-					return;
-				throw;
+				// The cell raised Error (a data error) and no handler cancelled it: the grid shows its message.
+				if (!(exception is ArgumentException || exception is FormatException || exception is InvalidCastException || exception is System.Data.DataException))
+					throw;
+				this.ShowDataErrorMessage(exception);
+				return;
 			}
 			row.HasPendingUpdate = true;
 			// The row is initialized again with its new value (InitializeRow, unless the event manager has it off).
@@ -2448,6 +2530,13 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Makes the shown data row that many rows below (or above) the active row active; the active cell follows in its column.</summary>
 		private void MoveActiveRow(int step)
 		{
+			// A row just added from the add row takes its place among the rows first (as leaving it does), and the add row shows again.
+			UltraGridRow added = this.ActiveRow;
+			if (added != null && added.ParentCollection != null && added.ParentCollection.AddRow == added)
+			{
+				added.HasPendingUpdate = false;
+				added.Update();
+			}
 			List<UltraGridRow> shown = this.ShownLineRows(this.GetLines()).Where(r => r.ListObject != null || IsTemplateRow(r)).ToList();
 			if (shown.Count == 0)
 				return;
@@ -2514,8 +2603,10 @@ namespace Infragistics.Win.UltraWinGrid
 				this.ScrollCardIntoView(row);
 				return;
 			}
-			if (index * this.LineHeight < this.scrollOffset)
-				this.scrollOffset = index * this.LineHeight;
+			if (index < this.fixedLineCount)
+				return;
+			if (this.LineTop(index) < this.fixedLineCount * this.LineHeight)
+				this.scrollOffset = (index - this.fixedLineCount) * this.LineHeight;
 			else if ((index + 1) * this.LineHeight > this.scrollOffset + this.RowsAreaHeight)
 				this.scrollOffset = (index + 1) * this.LineHeight - this.RowsAreaHeight;
 			this.Invalidate();
@@ -2524,7 +2615,8 @@ namespace Infragistics.Win.UltraWinGrid
 		protected override bool IsInputKey(Keys keyData)
 		{
 			Keys key = keyData & Keys.KeyCode;
-			return key == Keys.Up || key == Keys.Down || key == Keys.Left || key == Keys.Right || base.IsInputKey(keyData);
+			// Tab from a check box cell that Tab made active goes on to the next cell.
+			return key == Keys.Up || key == Keys.Down || key == Keys.Left || key == Keys.Right || (key == Keys.Tab && this.activeCell != null && this.activeCell.EditorResolved is CheckEditor) || base.IsInputKey(keyData);
 		}
 
 		/// <summary>Keys: F2 edits the active cell; up and down move the active row, left and right the active cell.</summary>
@@ -2535,6 +2627,8 @@ namespace Infragistics.Win.UltraWinGrid
 				return;
 			if (e.KeyCode == Keys.F2)
 				this.BeginCellEdit(this.activeCell, null);
+			else if (e.KeyCode == Keys.Tab && this.activeCell != null && this.activeCell.EditorResolved is CheckEditor)
+				this.TabToCell(e.Shift);
 			else if (e.KeyCode == Keys.Up || e.KeyCode == Keys.Down)
 				this.MoveActiveRow(e.KeyCode == Keys.Down ? 1 : -1);
 			else if ((e.KeyCode == Keys.Left || e.KeyCode == Keys.Right) && this.activeCell != null)

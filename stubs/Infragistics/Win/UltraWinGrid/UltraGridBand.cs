@@ -43,8 +43,9 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>For a child band: the parent list object's field that holds this band's list.</summary>
 		internal System.ComponentModel.PropertyDescriptor ChildProperty { get; set; }
 
-		/// <summary>The layout the band belongs to.</summary>
-		public UltraGridLayout Layout { get; internal set; }
+		/// <summary>The layout the band belongs to (its override's changes reach the layout's grid).</summary>
+		public UltraGridLayout Layout { get { return this.layout; } internal set { this.layout = value; this.Override.Layout = value; } }
+		private UltraGridLayout layout;
 
 		public int Index
 		{

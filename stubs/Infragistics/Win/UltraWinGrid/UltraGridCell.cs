@@ -55,7 +55,7 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 				catch (Exception exception)
 				{
-					ErrorEventArgs e = new ErrorEventArgs(exception);
+					ErrorEventArgs e = new ErrorEventArgs(exception) { ErrorType = ErrorType.Data };
 					if (this.Row.Grid != null)
 						this.Row.Grid.OnError(e);
 					if (!e.Cancel)
@@ -103,12 +103,14 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.Row.Grid.ActiveCell == this; }
 		}
 
-		/// <summary>Whether the cell, its row and its column allow edits and the band (else the layout) doesn't turn updates off.</summary>
+		/// <summary>Whether the cell, its row and its column allow edits, the bound field isn't read-only and the band (else the layout) doesn't turn updates off.</summary>
 		public bool CanEnterEditMode
 		{
 			get
 			{
 				if (this.Activation != Activation.AllowEdit || this.Row.Activation != Activation.AllowEdit || this.Column.CellActivation != Activation.AllowEdit)
+					return false;
+				if (this.Column.Property != null && this.Column.Property.IsReadOnly)
 					return false;
 				UltraGridBand band = this.Row.Band;
 				DefaultableBoolean allowUpdate = band.Override.AllowUpdate != DefaultableBoolean.Default || band.Layout == null ? band.Override.AllowUpdate : band.Layout.Override.AllowUpdate;

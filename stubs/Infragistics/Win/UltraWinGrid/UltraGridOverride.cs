@@ -96,6 +96,7 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			if (this.Layout != null && this.Layout.Grid != null)
 				this.Layout.Grid.OnPropertyChanged(new Infragistics.Shared.PropChangeInfo(this, id));
+			this.Repaint();
 		}
 		public AllowColSwapping AllowColSwapping { get; set; }
 		public FixedRowIndicator FixedRowIndicator { get; set; }
@@ -136,7 +137,9 @@ namespace Infragistics.Win.UltraWinGrid
 		private Appearance rowAlternateAppearance;
 		public int RowSpacingAfter { get; set; }
 		public int RowSpacingBefore { get; set; }
-		public DefaultableBoolean RowSelectors { get; set; }
+		/// <summary>Whether rows show selectors (Default: shown unless the layout's setting says otherwise); a change draws the grid again.</summary>
+		public DefaultableBoolean RowSelectors { get { return this.rowSelectors; } set { this.rowSelectors = value; this.Repaint(); } }
+		private DefaultableBoolean rowSelectors;
 		public Appearance TemplateAddRowAppearance { get; set; } = new Appearance();
 		public Appearance AddRowCellAppearance { get; set; } = new Appearance();
 		public Appearance SelectedCellAppearance { get; set; } = new Appearance();

@@ -11,7 +11,13 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 	{
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
-		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
+		/// <summary>The editor's look: each style draws its own back colour and border (StyleLook).</summary>
+		public EmbeddableElementDisplayStyle DisplayStyle
+		{
+			get { return this.displayStyle; }
+			set { this.displayStyle = value; Infragistics.Win.StyleLook.Apply(this, value); }
+		}
+		private EmbeddableElementDisplayStyle displayStyle;
 		private object value;
 
 		public event EventHandler ValueChanged;
@@ -93,10 +99,86 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 				if (object.Equals(this.value, value))
 					return;
 				this.value = value;
-				this.Text = value is DateTime && this.EditAs == EditAsType.Time ? ((DateTime)value).ToLongTimeString() : Convert.ToString(value);
+				this.settingText = true;
+				try
+				{
+					string dateFormat = value is DateTime ? DateMask.ToFormat(this.InputMask) : null;
+					this.Text = dateFormat != null ? ((DateTime)value).ToString(dateFormat) : value is DateTime && this.EditAs == EditAsType.Time ? ((DateTime)value).ToLongTimeString() : Convert.ToString(value);
+				}
+				finally
+				{
+					this.settingText = false;
+				}
 				if (this.ValueChanged != null)
 					this.ValueChanged(this, EventArgs.Empty);
 			}
+		}
+
+		/// <summary>Set while the value puts its text in the box.</summary>
+		private bool settingText;
+
+		/// <summary>Text the user types becomes the value (ValueChanged) once it reads as one: see ParseText.</summary>
+		protected override void OnTextChanged(EventArgs e)
+		{
+			base.OnTextChanged(e);
+			object parsed;
+			if (this.settingText || !this.ParseText(this.Text.Trim(), out parsed) || object.Equals(this.value, parsed))
+				return;
+			this.value = parsed;
+			if (this.ValueChanged != null)
+				this.ValueChanged(this, EventArgs.Empty);
+		}
+
+		/// <summary>
+		/// The value the text gives: none for an empty box; for EditAs Time a time of day ("14:30:00", or the digits "1430" or "143000") on the
+		/// value's day (today while there is none); for DateTime, or a date value, a date; for Double, UInteger and Numeric, or a number
+		/// value, a number of the value's type (else double, uint, decimal); otherwise the text. False while the text reads as none of these.
+		/// </summary>
+		private bool ParseText(string text, out object parsed)
+		{
+			parsed = null;
+			if (text.Length == 0)
+				return true;
+			System.Globalization.CultureInfo culture = System.Globalization.CultureInfo.CurrentCulture;
+			DateTime date;
+			if (this.EditAs == EditAsType.Time)
+			{
+				DateTime day = this.value is DateTime ? ((DateTime)this.value).Date : DateTime.Today;
+				int hours, minutes, seconds = 0;
+				bool digits = (text.Length == 4 || text.Length == 6) && text.Trim("0123456789".ToCharArray()).Length == 0;
+				if (digits && int.TryParse(text.Substring(0, 2), out hours) && int.TryParse(text.Substring(2, 2), out minutes) && (text.Length == 4 || int.TryParse(text.Substring(4, 2), out seconds))
+					&& hours < 24 && minutes < 60 && seconds < 60)
+					parsed = day.Add(new TimeSpan(hours, minutes, seconds));
+				else if (!digits && DateTime.TryParse(text, culture, System.Globalization.DateTimeStyles.NoCurrentDateDefault, out date))
+					parsed = day.Add(date.TimeOfDay);
+				return parsed != null;
+			}
+			if (this.EditAs == EditAsType.DateTime || this.value is DateTime)
+			{
+				if (!DateTime.TryParse(text, culture, System.Globalization.DateTimeStyles.None, out date))
+					return false;
+				parsed = date;
+				return true;
+			}
+			Type numberType = this.value != null && !(this.value is string) && this.value is IConvertible ? this.value.GetType()
+				: this.EditAs == EditAsType.Double ? typeof(double) : this.EditAs == EditAsType.UInteger ? typeof(uint) : this.EditAs == EditAsType.Numeric ? typeof(decimal) : null;
+			if (numberType == null)
+			{
+				parsed = this.Text;
+				return true;
+			}
+			decimal number;
+			if (!decimal.TryParse(text, System.Globalization.NumberStyles.Number, culture, out number))
+				return false;
+			try
+			{
+				parsed = Convert.ChangeType(number, numberType, culture);
+			}
+			catch (OverflowException)
+			{
+				return false;
+			}
+			return true;
 		}
 
 		void ISupportInitialize.BeginInit()

@@ -309,6 +309,8 @@ namespace Infragistics.Win.UltraWinOfficeNavBar
 				: where == PeekLocation.RightOfItem ? new Point(itemRect.Right, itemRect.Y)
 				: new Point(itemRect.X, Math.Max(0, itemRect.Y - peek.Height));
 			peek.Deactivate += (sender, args) => this.ClosePeek();
+			// Closed by its own close box: the content still goes back to its parent before the form disposes it with itself.
+			peek.FormClosed += (sender, args) => { if (this.peekForm == peek) this.ClosePeek(false); };
 
 			this.peekForm = peek;
 			this.peekItem = item;
@@ -332,7 +334,7 @@ namespace Infragistics.Win.UltraWinOfficeNavBar
 		}
 
 		/// <summary>Closes the open peek, gives its content back to the control it came from, and raises PeekClosed.</summary>
-		internal void ClosePeek()
+		internal void ClosePeek(bool closeForm = true)
 		{
 			Form peek = this.peekForm;
 			NavBarItem item = this.peekItem;
@@ -349,8 +351,11 @@ namespace Infragistics.Win.UltraWinOfficeNavBar
 				if (this.peekContentParent != null && !this.peekContentParent.IsDisposed)
 					this.peekContentParent.Controls.Add(control);
 			}
-			peek.Close();
-			peek.Dispose();
+			if (closeForm)
+			{
+				peek.Close();
+				peek.Dispose();
+			}
 			if (this.PeekClosed != null)
 				this.PeekClosed(this, new PeekClosedEventArgs(item));
 		}

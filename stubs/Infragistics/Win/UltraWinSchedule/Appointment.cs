@@ -68,8 +68,19 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>The key of the owner; "" for the unassigned owner.</summary>
 		public string OwnerKey { get; set; } = string.Empty;
 
-		/// <summary>The calendar the appointment was added to.</summary>
-		public UltraCalendarInfo CalendarInfo { get; set; }
+		private UltraCalendarInfo calendarInfo;
+
+		/// <summary>The calendar the appointment was added to (or given to: the calendar then watches its reminder too).</summary>
+		public UltraCalendarInfo CalendarInfo
+		{
+			get { return this.calendarInfo; }
+			set
+			{
+				this.calendarInfo = value;
+				if (value != null)
+					value.WatchReminder(this);
+			}
+		}
 
 		/// <summary>The owner of OwnerKey in the calendar (the owner set, before the appointment is added to one).</summary>
 		public Owner Owner

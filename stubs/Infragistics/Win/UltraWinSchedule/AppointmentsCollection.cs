@@ -18,7 +18,11 @@ namespace Infragistics.Win.UltraWinSchedule
 				item.CalendarInfo = this.calendarInfo;
 			base.InsertItem(index, item);
 			if (this.calendarInfo != null)
+			{
+				// The calendar checks its appointments' reminders: this one is no longer watched alone.
+				this.calendarInfo.UnwatchReminder(item);
 				this.calendarInfo.OnViewChanged();
+			}
 		}
 
 		protected override void RemoveItem(int index)

@@ -3,7 +3,8 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public enum DateIntervalUnits
 	{
-		Days,
+		// 343's VB sample sets 1440 (a day's minutes) where its C# twin 342 names Days.
+		Days = 1440,
 		Weeks,
 		Months,
 		Years,

@@ -9,7 +9,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		Grouped,
 		Overlapped,
 		ByOwner,
-		GroupByOwners,
+		// 343's VB sample sets 2 (owners within a date, its comment says) where its C# twin 342 names GroupByOwners.
+		GroupByOwners = OwnerWithinDate,
 		TimeSlot,
 		Owner,
 		Date,

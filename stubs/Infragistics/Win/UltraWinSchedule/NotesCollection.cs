@@ -1,10 +1,10 @@
-// Stand-in for the vendor control library (not its code): the notes of a calendar.
+// Stand-in for the vendor control library (not its code): the notes of a calendar; the calendar redraws its views on each change.
 using System;
 using System.Collections.ObjectModel;
 
 namespace Infragistics.Win.UltraWinSchedule
 {
-	public class NotesCollection : Collection<Note>
+	public class NotesCollection : ObservableCollection<Note>
 	{
 		public Note Add(DateTime date, string description)
 		{

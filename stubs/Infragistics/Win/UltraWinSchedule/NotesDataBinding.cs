@@ -10,7 +10,7 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	/// <summary>
 	/// Each row of the bound list becomes a note of the calendar (its date, description, data key and the owner whose key
-	/// the row names). The notes are made again when the data source or a member changes.
+	/// the row names). The notes are made again when the data source or a member changes, and when the list changes.
 	/// </summary>
 	public class NotesDataBinding
 	{
@@ -38,6 +38,14 @@ namespace Infragistics.Win.UltraWinSchedule
 			return ListBindingHelper.GetList(dataSource, dataMember) as IList;
 		}
 
+		private IBindingList boundList;
+
+		private void OnListChanged(object sender, ListChangedEventArgs e)
+		{
+			if (e.ListChangedType != ListChangedType.PropertyDescriptorAdded && e.ListChangedType != ListChangedType.PropertyDescriptorChanged && e.ListChangedType != ListChangedType.PropertyDescriptorDeleted)
+				this.Bind();
+		}
+
 		private void Bind()
 		{
 			UltraCalendarInfo calendar = this.CalendarInfo;
@@ -47,6 +55,15 @@ namespace Infragistics.Win.UltraWinSchedule
 				calendar.Notes.Remove(note);
 			this.bound.Clear();
 			IList list = GetRows(this.dataSource, null);
+			// The notes follow the list: a row added, removed or changed there makes them again.
+			if (this.boundList != list)
+			{
+				if (this.boundList != null)
+					this.boundList.ListChanged -= this.OnListChanged;
+				this.boundList = list as IBindingList;
+				if (this.boundList != null)
+					this.boundList.ListChanged += this.OnListChanged;
+			}
 			if (list == null)
 				return;
 			PropertyDescriptorCollection properties = ListBindingHelper.GetListItemProperties(list);

@@ -53,10 +53,12 @@ namespace Infragistics.Win.UltraWinSchedule
 			return owner;
 		}
 
-		/// <summary>Walks the owners (a snapshot, so the collection may change meanwhile).</summary>
+		/// <summary>Walks the unassigned owner, then the owners (a snapshot, so the collection may change meanwhile).</summary>
 		public new OwnerEnumerator GetEnumerator()
 		{
-			return new OwnerEnumerator(new System.Collections.Generic.List<Owner>(this));
+			System.Collections.Generic.List<Owner> owners = new System.Collections.Generic.List<Owner> { this.UnassignedOwner };
+			owners.AddRange(this.Items);
+			return new OwnerEnumerator(owners);
 		}
 
 		/// <summary>Walks a list of owners.</summary>
@@ -98,7 +100,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>Whether an owner has the key.</summary>
 		public bool Exists(string key)
 		{
-			foreach (Owner owner in this)
+			foreach (Owner owner in this.Items)
 				if (owner.Key == key)
 					return true;
 			return false;
@@ -111,7 +113,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			{
 				if (string.IsNullOrEmpty(key))
 					return this.UnassignedOwner;
-				foreach (Owner owner in this)
+				foreach (Owner owner in this.Items)
 					if (owner.Key == key)
 						return owner;
 				return null;

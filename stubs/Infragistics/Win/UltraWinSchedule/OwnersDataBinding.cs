@@ -58,8 +58,13 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.listWatched = list as IBindingList;
 			if (this.listWatched != null)
 				this.listWatched.ListChanged += this.OnListChanged;
+			// An owner whose key is still listed is kept (the same object, with what the calendar set on it that no member binds).
+			System.Collections.Generic.Dictionary<string, Owner> previous = new System.Collections.Generic.Dictionary<string, Owner>();
 			foreach (Owner owner in this.bound)
+			{
+				previous[owner.Key] = owner;
 				calendar.Owners.Remove(owner);
+			}
 			this.bound.Clear();
 			if (list == null)
 				return;
@@ -72,9 +77,23 @@ namespace Infragistics.Win.UltraWinSchedule
 					calendar.OnOwnerDataError(new OwnerDataErrorEventArgs(OwnersDataBindingPropertyId.Key, key, "The owner key '" + key + "' is missing or already used."));
 					continue;
 				}
-				Owner owner = new Owner(key, AppointmentsDataBinding.Value(properties, row, this.nameMember) as string);
-				owner.EmailAddress = AppointmentsDataBinding.Value(properties, row, this.emailAddressMember) as string;
-				owner.Visible = AppointmentsDataBinding.Value(properties, row, this.visibleMember) as bool? ?? true;
+				Owner owner;
+				if (previous.TryGetValue(key, out owner))
+				{
+					previous.Remove(key);
+					if (!string.IsNullOrEmpty(this.nameMember))
+						owner.Name = AppointmentsDataBinding.Value(properties, row, this.nameMember) as string;
+					if (!string.IsNullOrEmpty(this.emailAddressMember))
+						owner.EmailAddress = AppointmentsDataBinding.Value(properties, row, this.emailAddressMember) as string;
+					if (!string.IsNullOrEmpty(this.visibleMember))
+						owner.Visible = AppointmentsDataBinding.Value(properties, row, this.visibleMember) as bool? ?? true;
+				}
+				else
+				{
+					owner = new Owner(key, AppointmentsDataBinding.Value(properties, row, this.nameMember) as string);
+					owner.EmailAddress = AppointmentsDataBinding.Value(properties, row, this.emailAddressMember) as string;
+					owner.Visible = AppointmentsDataBinding.Value(properties, row, this.visibleMember) as bool? ?? true;
+				}
 				calendar.OnOwnerDataInitialized(new OwnerDataInitializedEventArgs(owner));
 				calendar.Owners.Add(owner);
 				this.bound.Add(owner);

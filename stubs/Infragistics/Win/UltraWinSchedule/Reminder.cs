@@ -5,7 +5,22 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public class Reminder
 	{
-		public bool Enabled { get; set; }
+		private bool enabled;
+
+		/// <summary>Whether the reminder is on; turning it on again lets it come due again.</summary>
+		public bool Enabled
+		{
+			get { return this.enabled; }
+			set
+			{
+				if (value && !this.enabled)
+					this.Shown = false;
+				this.enabled = value;
+			}
+		}
+
+		/// <summary>Whether the calendar's reminder check raised it already (it is raised once, again after a snooze).</summary>
+		internal bool Shown { get; set; }
 		public int DisplayInterval { get; set; }
 		public DisplayIntervalUnits DisplayIntervalUnits { get; set; }
 
@@ -16,6 +31,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		public void Snooze(SnoozeIntervalUnits units, int interval)
 		{
 			this.SnoozedUntil = DateTime.Now.Add(ToTimeSpan((int)units, interval));
+			this.Shown = false;
 		}
 
 		/// <summary>Whether the reminder is due at the time for an appointment starting at start.</summary>

@@ -5,8 +5,9 @@ namespace Infragistics.Win.UltraWinSchedule
 	{
 		Default = 0,
 		None = 1,
-		Single = 2,
-		Extended = 3,
+		// 285's VB sample sets 2 where its C# twin 334 names Extended.
+		Extended = 2,
+		Single = 3,
 		SingleAutoDrag = 4,
 		ExtendedAutoDrag = 5
 	}

@@ -3,7 +3,8 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public enum TimelineViewOwnerGroupingStyle
 	{
-		Classic,
 		Separate,
+		// 343's VB sample sets 1 where its C# twin 342 names Classic.
+		Classic,
 	}
 }

@@ -4,7 +4,21 @@ namespace Infragistics.Win.UltraWinSchedule
 	public class UltraCalendarInfo : CalendarInfo
 	{
 		public bool AllowAllDayEvents { get; set; } = true;
-		public Day ActivateDay(System.DateTime date) { /* makes the date the active day */ this.ActiveDay = new Day(date); return this.ActiveDay; }
+		/// <summary>Makes the date the active day and brings it into the views: a date outside the selected days becomes the selected day.</summary>
+		public Day ActivateDay(System.DateTime date)
+		{
+			bool selected = false;
+			foreach (DateRange range in this.SelectedDateRanges)
+				selected |= date.Date >= range.StartDate && date.Date <= range.EndDate;
+			if (!selected)
+			{
+				this.SelectedDateRanges.Clear();
+				this.SelectedDateRanges.Add(date);
+			}
+			this.ActiveDay = this.GetDay(date, true);
+			this.OnViewChanged();
+			return this.ActiveDay;
+		}
 		private readonly HolidaysCollection holidays = new HolidaysCollection();
 		private readonly OwnersCollection owners;
 		private readonly AppointmentsCollection appointments;
@@ -20,6 +34,8 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.DataBindingsForNotes.CalendarInfo = this;
 			this.selectedNotes = new SelectedNotesCollection(this);
 			this.visibleOwners = new VisibleOwnersCollection(this);
+			this.holidays.CollectionChanged += delegate { this.OnViewChanged(); };
+			this.notes.CollectionChanged += delegate { this.OnViewChanged(); };
 		}
 
 		private readonly SelectedAppointmentsCollection selectedAppointments;
@@ -90,6 +106,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 			if (this.CalendarInfoChanged != null)
 				this.CalendarInfoChanged(this, new CalendarInfoChangedEventArgs(propChange));
+			// The views show the change (an owner shown or hidden, added or removed).
+			this.OnViewChanged();
 		}
 
 		internal void OnAfterSelectedDateRangeChange()
@@ -161,17 +179,55 @@ namespace Infragistics.Win.UltraWinSchedule
 			get { return this.notes; }
 		}
 
-		/// <summary>Raises BeforeDisplayReminderDialog for each appointment whose enabled reminder is due now (the stand-in shows no reminder dialog of its own).</summary>
+		/// <summary>Raises BeforeDisplayReminderDialog for each appointment (of the calendar, or given the calendar) whose enabled
+		/// reminder is due now and was not raised yet (the stand-in shows no reminder dialog of its own). The calendar checks so
+		/// every second while it has appointments.</summary>
 		public void CheckAppointmentReminders()
 		{
 			System.DateTime now = System.DateTime.Now;
-			foreach (Appointment appointment in new System.Collections.Generic.List<Appointment>(this.appointments))
+			System.Collections.Generic.List<Appointment> all = new System.Collections.Generic.List<Appointment>(this.appointments);
+			all.AddRange(this.watchedAlone);
+			foreach (Appointment appointment in all)
 			{
-				if (!appointment.HasReminder || !appointment.Reminder.IsDue(appointment.StartDateTime, now))
+				if (!appointment.HasReminder || appointment.Reminder.Shown || !appointment.Reminder.IsDue(appointment.StartDateTime, now))
 					continue;
+				appointment.Reminder.Shown = true;
 				if (this.BeforeDisplayReminderDialog != null)
 					this.BeforeDisplayReminderDialog(this, new CancelableAppointmentEventArgs(appointment));
 			}
+		}
+
+		/// <summary>The appointments given this calendar without being added to its appointments.</summary>
+		private readonly System.Collections.Generic.List<Appointment> watchedAlone = new System.Collections.Generic.List<Appointment>();
+		private System.Windows.Forms.Timer reminderTimer;
+
+		/// <summary>Watches the reminder of an appointment given the calendar, and starts the reminder check.</summary>
+		internal void WatchReminder(Appointment appointment)
+		{
+			if (!this.watchedAlone.Contains(appointment))
+				this.watchedAlone.Add(appointment);
+			if (this.reminderTimer == null)
+			{
+				this.reminderTimer = new System.Windows.Forms.Timer { Interval = 1000 };
+				this.reminderTimer.Tick += (sender, e) => this.CheckAppointmentReminders();
+				this.reminderTimer.Start();
+			}
+		}
+
+		/// <summary>An appointment added to the calendar's appointments is checked with them.</summary>
+		internal void UnwatchReminder(Appointment appointment)
+		{
+			this.watchedAlone.Remove(appointment);
+		}
+
+		protected override void Dispose(bool disposing)
+		{
+			if (disposing && this.reminderTimer != null)
+			{
+				this.reminderTimer.Dispose();
+				this.reminderTimer = null;
+			}
+			base.Dispose(disposing);
 		}
 
 		/// <summary>Raised before the appointment dialog opens; a handler that cancels shows its own dialog.</summary>
@@ -243,7 +299,8 @@ namespace Infragistics.Win.UltraWinSchedule
 			System.Xml.Linq.XElement root = new System.Xml.Linq.XElement("CalendarInfo");
 			if ((categories & CalendarInfoCategories.Owners) != 0)
 				foreach (Owner owner in this.Owners)
-					root.Add(new System.Xml.Linq.XElement("Owner", new System.Xml.Linq.XAttribute("Key", owner.Key), new System.Xml.Linq.XAttribute("Name", owner.Name ?? string.Empty), new System.Xml.Linq.XAttribute("Visible", owner.Visible)));
+					if (!owner.IsUnassigned)
+						root.Add(new System.Xml.Linq.XElement("Owner", new System.Xml.Linq.XAttribute("Key", owner.Key), new System.Xml.Linq.XAttribute("Name", owner.Name ?? string.Empty), new System.Xml.Linq.XAttribute("Visible", owner.Visible)));
 			if ((categories & CalendarInfoCategories.Appointments) != 0)
 				foreach (Appointment appointment in this.Appointments)
 					root.Add(new System.Xml.Linq.XElement("Appointment",

@@ -179,14 +179,28 @@ namespace Infragistics.Win.UltraWinSchedule
 				this.Invalidate();
 		}
 
-		/// <summary>The stand-in shows no columns to scroll to.</summary>
+		/// <summary>Brings the column of the date and owner into view: the view lays every column of its days side by side,
+		/// so a date not among them becomes the selected day.</summary>
 		public void EnsureColumnInView(System.DateTime date, Owner owner, bool scrollToTop)
 		{
+			foreach (VisibleDay day in this.VisibleDays)
+				if (day.Date == date.Date)
+					return;
+			this.CalendarInfo.SelectedDateRanges.Clear();
+			this.CalendarInfo.SelectedDateRanges.Add(date);
+			this.Invalidate();
 		}
 
-		/// <summary>The stand-in shows no time slots to scroll to.</summary>
+		/// <summary>Scrolls the slots so the one holding the time shows: at the top when scrollToTop is set, else only when it is out of view.</summary>
 		public void EnsureTimeSlotVisible(System.DateTime time, bool scrollToTop)
 		{
+			int index = (int)(time.TimeOfDay.TotalMinutes / (int)this.timeSlotInterval), top = this.TopSlotIndex;
+			if (index >= this.TimeSlots.Count)
+				return;
+			if (scrollToTop || index < top)
+				this.ScrollToSlot(index);
+			else if (index >= top + this.ShownSlots)
+				this.ScrollToSlot(index - this.ShownSlots + 1);
 		}
 		public int PreferredInViewGroupCount { get; set; }
 		public bool AutoAppointmentCreate { get; set; } = true;
@@ -815,8 +829,11 @@ namespace Infragistics.Win.UltraWinSchedule
 			foreach (System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle> shown in this.AppointmentLayout())
 			{
 				System.Drawing.Rectangle box = shown.Value;
-				g.FillRectangle(System.Drawing.Brushes.LightSteelBlue, box);
 				bool selected = this.CalendarInfo.SelectedAppointments.Contains(shown.Key);
+				// A selected appointment takes the look's selected appointment back colour where one is set.
+				System.Drawing.Color fill = selected && this.CalendarLook.SelectedAppointmentAppearance.BackColor != System.Drawing.Color.Empty ? this.CalendarLook.SelectedAppointmentAppearance.BackColor : System.Drawing.Color.LightSteelBlue;
+				using (System.Drawing.SolidBrush brush = new System.Drawing.SolidBrush(fill))
+					g.FillRectangle(brush, box);
 				g.DrawRectangle(selected ? System.Drawing.Pens.Black : System.Drawing.Pens.SteelBlue, box.X, box.Y, box.Width - 1, box.Height - 1);
 				// The appointment's element holds its subject's text element; the creation filter may add elements (images) or move it.
 				DayView.AppointmentUIElement appointment = new DayView.AppointmentUIElement(this.UIElement, shown.Key) { Rect = box };

@@ -153,6 +153,14 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.CalendarInfo.ClearSelectedDays(null);
 			this.CalendarInfo.GetDay(day.Date, true).Selected = true;
 			this.CalendarInfo.ActivateDay(day.Date);
+			// A click on a note selects it (Ctrl adds it); a click elsewhere drops the selected notes.
+			Note note = this.GetNoteFromPoint(e.X, e.Y);
+			SelectedNotesCollection notes = this.CalendarInfo.SelectedNotes;
+			if ((System.Windows.Forms.Control.ModifierKeys & System.Windows.Forms.Keys.Control) == 0 && !(note != null && notes.Count == 1 && notes[0] == note))
+				notes.Clear();
+			if (note != null)
+				notes.Add(note);
+			this.Invalidate();
 			// Under touch metrics a drag (a swipe) up or down scrolls the weeks.
 			if (Infragistics.Win.Touch.UltraTouchProvider.IsTouchEnabled(this))
 			{
@@ -307,16 +315,28 @@ namespace Infragistics.Win.UltraWinSchedule
 			return this.HitCell(x, y, out row, out column) && row < 0 ? new DayOfWeek(this.FirstShownDate.AddDays(column).DayOfWeek) : null;
 		}
 
+		private readonly System.Collections.Generic.HashSet<Appearance> watchedAppearances = new System.Collections.Generic.HashSet<Appearance>();
+
+		/// <summary>Fills the rectangle with the look's appearance (its back colour, gradient, image); a later change of the appearance draws the view again.</summary>
+		private void FillWith(System.Drawing.Graphics g, System.Drawing.Rectangle rect, Appearance appearance)
+		{
+			if (this.watchedAppearances.Add(appearance))
+				appearance.Changed += (sender, e) => this.Invalidate();
+			AppearancePainting.FillBackground(g, rect, appearance);
+		}
+
 		protected override void OnPaint(System.Windows.Forms.PaintEventArgs e)
 		{
 			base.OnPaint(e);
 			System.Drawing.Size cell = this.CellSize;
 			System.Drawing.Graphics g = e.Graphics;
 			System.Windows.Forms.TextFormatFlags flags = System.Windows.Forms.TextFormatFlags.Left | System.Windows.Forms.TextFormatFlags.SingleLine | System.Windows.Forms.TextFormatFlags.EndEllipsis;
+			UltraCalendarLook look = this.CalendarLook;
 			for (int column = 0; column < 7; column++)
 			{
 				System.Drawing.Rectangle header = new System.Drawing.Rectangle(column * cell.Width, 0, cell.Width, HeaderHeight);
 				g.FillRectangle(System.Drawing.SystemBrushes.Control, header);
+				this.FillWith(g, header, look.DayOfWeekHeaderAppearance);
 				System.Windows.Forms.TextRenderer.DrawText(g, this.FirstShownDate.AddDays(column).DayOfWeek.ToString(), this.Font, header, this.ForeColor, flags | System.Windows.Forms.TextFormatFlags.VerticalCenter);
 			}
 			for (int row = 0; row < this.WeeksShown; row++)
@@ -332,9 +352,14 @@ namespace Infragistics.Win.UltraWinSchedule
 					AppearanceData dayLook = new AppearanceData(), numberLook = new AppearanceData();
 					if (this.FilterDraw(day, g, DrawPhase.BeforeDrawElement, ref dayLook))
 						continue;
+					// The look's day appearance (today's over it), then the draw filter's colour.
+					this.FillWith(g, bounds, look.DayAppearance);
+					if (date == System.DateTime.Today)
+						this.FillWith(g, bounds, look.TodayAppearance);
 					this.FillLook(g, bounds, dayLook);
 					g.DrawRectangle(System.Drawing.SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
 					bool numberDrawn = this.FilterDraw(number, g, DrawPhase.BeforeDrawElement, ref numberLook);
+					this.FillWith(g, number.Rect, look.DayHeaderAppearance);
 					this.FillLook(g, number.Rect, numberLook);
 					// The calendar's active day shows its date line highlighted.
 					bool active = this.CalendarInfo.ActiveDay != null && this.CalendarInfo.ActiveDay.Date == date;
@@ -350,7 +375,10 @@ namespace Infragistics.Win.UltraWinSchedule
 						System.Drawing.Rectangle line = new System.Drawing.Rectangle(bounds.X + 4, bounds.Y + (i + 1) * LineHeight, bounds.Width - 6, LineHeight);
 						if (line.Bottom > bounds.Bottom)
 							break;
-						if (activity is Appointment && this.CalendarInfo.SelectedAppointments.Contains((Appointment)activity))
+						// Each activity line takes the look's appearance for its kind (the selected one's where it is selected) and a selected one is framed.
+						bool selected = activity is Appointment ? this.CalendarInfo.SelectedAppointments.Contains((Appointment)activity) : activity is Note && System.Linq.Enumerable.Contains(this.CalendarInfo.SelectedNotes, (Note)activity);
+						this.FillWith(g, line, activity is Holiday ? look.HolidayAppearance : activity is Appointment ? (selected ? look.SelectedAppointmentAppearance : look.AppointmentAppearance) : (selected ? look.SelectedNoteAppearance : look.NoteAppearance));
+						if (selected)
 							g.DrawRectangle(System.Drawing.SystemPens.Highlight, line.X, line.Y, line.Width - 1, line.Height - 1);
 						System.Windows.Forms.TextRenderer.DrawText(g, text, this.Font, line, dayLook.ForeColor.IsEmpty ? this.ForeColor : dayLook.ForeColor, flags);
 					}

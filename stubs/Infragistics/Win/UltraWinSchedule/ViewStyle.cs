@@ -4,10 +4,11 @@ namespace Infragistics.Win.UltraWinSchedule
 	public enum ViewStyle
 	{
 		Default,
-		Office2010,
+		Standard,
 		Office2007,
 		Office2003,
-		Standard,
+		// 343's VB sample sets 4 where its C# twin 342 names Office2010.
+		Office2010,
 		Office2000,
 		VisualStudio2005,
 		Office2013

@@ -16,8 +16,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		private List<Owner> Current()
 		{
 			List<Owner> visible = new List<Owner>();
-			if (this.calendarInfo.Owners.UnassignedOwner.Visible)
-				visible.Add(this.calendarInfo.Owners.UnassignedOwner);
+			// The owners walk the unassigned owner first.
 			foreach (Owner owner in this.calendarInfo.Owners)
 				if (owner.Visible)
 					visible.Add(owner);

@@ -5,7 +5,8 @@ namespace Infragistics.Win.UltraWinScrollBar
 	{
 		Automatic,
 		Never,
-		Always,
+		// 270's VB sample sets 2 where its C# twin 351 names NeverShowMobileOptimized.
 		NeverShowMobileOptimized,
+		Always,
 	}
 }

@@ -11,7 +11,14 @@ namespace Infragistics.Win.UltraWinScrollBar
 		private Appearance buttonAppearance;
 		private Appearance thumbAppearance;
 
-		public ScrollBarViewStyle ViewStyle { get; set; }
+		private ScrollBarViewStyle viewStyle;
+
+		/// <summary>The bars' look (StyleLook); a change draws them again.</summary>
+		public ScrollBarViewStyle ViewStyle
+		{
+			get { return this.viewStyle; }
+			set { this.viewStyle = value; if (this.Changed != null) this.Changed(this, EventArgs.Empty); }
+		}
 		public ScrollBarArrowStyle ScrollBarArrowStyle { get; set; }
 		public DefaultableBoolean ShowMinMaxButtons { get; set; }
 		public Appearance ButtonAppearanceHorizontal { get; set; } = new Appearance();
@@ -19,7 +26,7 @@ namespace Infragistics.Win.UltraWinScrollBar
 		private int verticalScrollBarWidth;
 		private int horizontalScrollBarHeight;
 
-		/// <summary>Raised when a scroll bar size changes, so that the control drawing the bars draws them again.</summary>
+		/// <summary>Raised when a scroll bar size or the view style changes, so that the control drawing the bars draws them again.</summary>
 		internal event EventHandler Changed;
 
 		/// <summary>The vertical bar's width (0: the system's).</summary>

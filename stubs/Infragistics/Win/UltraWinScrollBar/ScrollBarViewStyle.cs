@@ -7,6 +7,7 @@ namespace Infragistics.Win.UltraWinScrollBar
 		Standard,
 		Office2007,
 		Office2013,
-		Office2010,
+		// 077 starts its view style combo at 6, the Office 2010 look its other combos start at.
+		Office2010 = 6,
 	}
 }

@@ -8,8 +8,35 @@ namespace Infragistics.Win.UltraWinScrollBar
 	{
 		/// <summary>The size the scroll bar takes when it is not sized automatically.</summary>
 		public Size NonAutoSize { get; set; }
-		public ScrollBarViewStyle ViewStyle { get; set; }
-		public UIElementButtonStyle ButtonStyle { get; set; }
+		private ScrollBarViewStyle viewStyle;
+		private UIElementButtonStyle buttonStyle;
+
+		/// <summary>The bar's look: each style its own track and thumb colours (StyleLook).</summary>
+		public ScrollBarViewStyle ViewStyle
+		{
+			get { return this.viewStyle; }
+			set { this.viewStyle = value; this.Invalidate(); }
+		}
+
+		/// <summary>The look of the bar's arrow buttons (StyleLook).</summary>
+		public UIElementButtonStyle ButtonStyle
+		{
+			get { return this.buttonStyle; }
+			set { this.buttonStyle = value; this.Invalidate(); }
+		}
+
+		/// <summary>A view or button style other than Default draws the bar in its look over Mono's.</summary>
+		protected override void OnPaint(PaintEventArgs e)
+		{
+			base.OnPaint(e);
+			StyleLook.PaintScrollBar(e.Graphics, this, this.viewStyle, this.buttonStyle);
+		}
+
+		protected override void OnValueChanged(System.EventArgs e)
+		{
+			base.OnValueChanged(e);
+			this.Invalidate();
+		}
 		public DefaultableBoolean UseOsThemes { get; set; }
 
 		public void BeginInit()

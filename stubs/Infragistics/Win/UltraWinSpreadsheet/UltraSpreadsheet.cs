@@ -1,4 +1,9 @@
-// Stand-in for the vendor control library (not its code): the spreadsheet control.
+// Stand-in for the vendor control library (not its code): the spreadsheet control. It draws the first
+// worksheet's cells as a plain grid with column letters and row numbers, and redraws when a sort moves them;
+// the mouse wheel scrolls the rows.
+using System;
+using System.Drawing;
+using System.Windows.Forms;
 using Infragistics.Controls.Grids;
 using Infragistics.Documents.Excel;
 
@@ -23,10 +28,81 @@ namespace Infragistics.Win.UltraWinSpreadsheet
 			}
 		}
 
+		private const int HeaderHeight = 20, RowHeight = 20, RowHeaderWidth = 40, ColumnWidth = 80;
+		private int firstRow;
+
+		public UltraSpreadsheet()
+		{
+			this.SetStyle(ControlStyles.AllPaintingInWmPaint | ControlStyles.OptimizedDoubleBuffer | ControlStyles.ResizeRedraw | ControlStyles.UserPaint, true);
+			this.BackColor = SystemColors.Window;
+		}
+
 		public Workbook Workbook
 		{
 			get { return this.Implementation.Workbook; }
-			set { this.Implementation.Workbook = value; }
+			set
+			{
+				this.Implementation.Workbook = value;
+				if (value != null && value.Worksheets.Count > 0)
+				{
+					// A sort moves the cells' values: show them again once it has run.
+					Infragistics.Documents.Excel.Sorting.SortConditionCollection<Infragistics.Documents.Excel.Sorting.RelativeIndex> conditions = value.Worksheets[0].SortSettings.SortConditions;
+					Action sort = conditions.Changed;
+					conditions.Changed = () => { if (sort != null) sort(); this.Invalidate(); };
+				}
+				this.Invalidate();
+			}
+		}
+
+		private static string ColumnName(int column)
+		{
+			string name = string.Empty;
+			for (column++; column > 0; column = (column - 1) / 26)
+				name = (char)('A' + (column - 1) % 26) + name;
+			return name;
+		}
+
+		protected override void OnPaint(PaintEventArgs e)
+		{
+			base.OnPaint(e);
+			Graphics g = e.Graphics;
+			Worksheet sheet = this.Workbook.Worksheets.Count > 0 ? this.Workbook.Worksheets[0] : null;
+			int columns = (this.ClientSize.Width - RowHeaderWidth) / ColumnWidth + 1, rows = (this.ClientSize.Height - HeaderHeight) / RowHeight + 1;
+			g.FillRectangle(SystemBrushes.Control, 0, 0, this.ClientSize.Width, HeaderHeight);
+			g.FillRectangle(SystemBrushes.Control, 0, 0, RowHeaderWidth, this.ClientSize.Height);
+			for (int c = 0; c < columns; c++)
+			{
+				Rectangle header = new Rectangle(RowHeaderWidth + c * ColumnWidth, 0, ColumnWidth, HeaderHeight);
+				g.DrawRectangle(SystemPens.ControlDark, header);
+				TextRenderer.DrawText(g, ColumnName(c), this.Font, header, SystemColors.ControlText);
+			}
+			for (int r = 0; r < rows; r++)
+			{
+				int y = HeaderHeight + r * RowHeight, rowIndex = this.firstRow + r;
+				Rectangle header = new Rectangle(0, y, RowHeaderWidth, RowHeight);
+				g.DrawRectangle(SystemPens.ControlDark, header);
+				TextRenderer.DrawText(g, (rowIndex + 1).ToString(), this.Font, header, SystemColors.ControlText);
+				WorksheetRow row = sheet != null ? sheet.Rows.GetIfCreated(rowIndex) : null;
+				for (int c = 0; c < columns; c++)
+				{
+					Rectangle cell = new Rectangle(RowHeaderWidth + c * ColumnWidth, y, ColumnWidth, RowHeight);
+					g.DrawRectangle(SystemPens.ControlLight, cell);
+					WorksheetCell worksheetCell = row == null ? null : System.Linq.Enumerable.FirstOrDefault(row.Cells.Entries, entry => entry.Key == c).Value;
+					if (worksheetCell == null)
+						continue;
+					object value = worksheetCell.Value;
+					TextFormatFlags align = value is string || value == null ? TextFormatFlags.Left : TextFormatFlags.Right;
+					cell.Inflate(-2, 0);
+					TextRenderer.DrawText(g, worksheetCell.GetText(), this.Font, cell, this.ForeColor, align | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
+				}
+			}
+		}
+
+		protected override void OnMouseWheel(MouseEventArgs e)
+		{
+			base.OnMouseWheel(e);
+			this.firstRow = Math.Max(0, this.firstRow - e.Delta / 40);
+			this.Invalidate();
 		}
 
 		/// <summary>The adapter that lets the spreadsheet show charts, as set.</summary>

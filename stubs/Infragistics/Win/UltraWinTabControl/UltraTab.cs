@@ -16,7 +16,7 @@ namespace Infragistics.Win.UltraWinTabControl
 		public string ForceApplyResources { get; set; }
 
 		/// <summary>The tab control the tab belongs to.</summary>
-		public UltraTabControl TabControl { get; internal set; }
+		public UltraTabControlBase TabControl { get; internal set; }
 
 		/// <summary>The tab's position in its tab control's tabs (-1 before it is added).</summary>
 		public int Index

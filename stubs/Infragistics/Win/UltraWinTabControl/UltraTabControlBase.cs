@@ -1,21 +1,1191 @@
-// Stand-in for the vendor control library (not its code): the base of the tab controls: tabs, selected tab, orientation, header area and note-page ear images (plain: kept as set).
+// Stand-in for the vendor control library (not its code): the base of the tab controls (the tab control and the tab strip): a row of tab captions with its buttons, and the selected tab's page in the area beside it; orientation, header area and note-page ear images (kept as set).
+using System;
 using System.Collections.Generic;
+using System.ComponentModel;
 using System.Drawing;
+using System.Linq;
+using System.Windows.Forms;
 using Infragistics.Win.UltraWinTabs;
 
 namespace Infragistics.Win.UltraWinTabControl
 {
-	public abstract class UltraTabControlBase : UltraControlBase
+	public abstract class UltraTabControlBase : UltraControlBase, ISupportInitialize
 	{
+		public System.Drawing.Size ImageSize { get; set; }
+		public System.Drawing.Color BackColorInternal { get; set; }
+		private Infragistics.Win.UltraWinTabs.TabLayoutStyle tabLayoutStyleValue;
+		public Infragistics.Win.UltraWinTabs.TabLayoutStyle TabLayoutStyle
+		{
+			get { return this.tabLayoutStyleValue; }
+			set
+			{
+				this.tabLayoutStyleValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		public Infragistics.Win.IUIElementDrawFilter DrawFilter { get; set; }
+		private System.Drawing.Size tabSizeValue;
+
+		/// <summary>The tabs' height (where set), and their width under a fixed tab layout style.</summary>
+		public System.Drawing.Size TabSize
+		{
+			get { return this.tabSizeValue; }
+			set
+			{
+				this.tabSizeValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		public DefaultableBoolean UseHotTracking { get; set; }
+		public Appearance TabHeaderAreaAppearance { get; set; } = new Appearance();
+		public Appearance HotTrackAppearance { get; set; } = new Appearance();
+		public Appearance HotTrackCloseButtonAppearance { get; set; } = new Appearance();
+		public event ActiveTabChangedEventHandler ActiveTabChanged;
+		public event SelectedTabChangedEventHandler SelectedTabChanged;
+
+		/// <summary>Raised before another tab is selected; a handler can cancel the change.</summary>
+		public event SelectedTabChangingEventHandler SelectedTabChanging;
+
+		/// <summary>Raised before another tab becomes active (the stand-in's active tab is the selected one); a handler can cancel the change.</summary>
+		public event ActiveTabChangingEventHandler ActiveTabChanging;
+		public event PerformingActionEventHandler PerformingAction;
+		public event PerformedActionEventHandler PerformedAction;
+		public event TabMovingEventHandler TabMoving;
+		public event TabMovedEventHandler TabMoved;
+		public event TabScrollingEventHandler TabScrolling;
+		public event TabScrolledEventHandler TabScrolled;
+
+		/// <summary>Raised when the selected tab's page changes size with the control.</summary>
+		public event TabPageResizedEventHandler TabPageResized;
+
+		/// <summary>The height of a tab: TabSize's height where set, else a caption's (half as high again under touch metrics) and the padding above and below.</summary>
+		private int HeaderHeight
+		{
+			get { return this.TabSize.Height > 0 ? this.TabSize.Height : Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 22) + 2 * Math.Max(0, this.TabPadding.Height); }
+		}
+		private UltraTab selectedTab;
+
+		protected UltraTabControlBase()
+		{
+			this.Tabs = new UltraTabsCollection(this);
+			this.TabPageMargins.Changed = this.OnHeaderChanged;
+			this.SetStyle(ControlStyles.ResizeRedraw | ControlStyles.OptimizedDoubleBuffer, true);
+		}
+
+		public UltraTabsCollection Tabs { get; }
+		public UltraTabSharedControlsPage SharedControlsPage { get; set; }
+		public UIElementButtonStyle TabButtonStyle { get; set; }
+
+		/// <summary>The controls shown for every tab (they sit on the shared controls page).</summary>
+		public SharedControlsCollection SharedControls { get; } = new SharedControlsCollection();
+		public Appearance SelectedTabAppearance { get; set; } = new Appearance();
+		public Appearance ClientAreaAppearance { get; set; } = new Appearance();
+		/// <summary>The name of the style set of the loaded style library the control takes its look from.</summary>
+		public string StyleSetName { get; set; }
+		private UltraTabControlStyle styleValue;
+		public UltraTabControlStyle Style
+		{
+			get { return this.styleValue; }
+			set
+			{
+				this.styleValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		public TabPageMargins TabPageMargins { get; } = new TabPageMargins();
+		public ViewStyle ViewStyle { get; set; }
+		private DefaultableBoolean showTabListButtonValue;
+		public DefaultableBoolean ShowTabListButton
+		{
+			get { return this.showTabListButtonValue; }
+			set
+			{
+				this.showTabListButtonValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		private Infragistics.Win.UltraWinTabs.ScrollButtonTypes scrollButtonTypesValue = Infragistics.Win.UltraWinTabs.ScrollButtonTypes.Default;
+		public Infragistics.Win.UltraWinTabs.ScrollButtonTypes ScrollButtonTypes
+		{
+			get { return this.scrollButtonTypesValue; }
+			set
+			{
+				this.scrollButtonTypesValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		private Infragistics.Win.UltraWinTabs.TabCloseButtonLocation closeButtonLocationValue;
+		public Infragistics.Win.UltraWinTabs.TabCloseButtonLocation CloseButtonLocation
+		{
+			get { return this.closeButtonLocationValue; }
+			set
+			{
+				this.closeButtonLocationValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		public Appearance Appearance { get; set; } = new Appearance();
+		public DefaultableInteger SpaceBeforeTabs { get; set; }
+		public Infragistics.Win.UltraWinTabs.TextOrientation TextOrientation { get; set; }
+
+		// Settings of the tab area and its buttons (the stand-in keeps what is set; it draws one row of captions).
+		public bool AllowTabMoving { get; set; }
+		private DefaultableInteger interTabSpacingValue;
+		public DefaultableInteger InterTabSpacing
+		{
+			get { return this.interTabSpacingValue; }
+			set
+			{
+				this.interTabSpacingValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		public Infragistics.Win.UltraWinTabs.ScrollArrowStyle ScrollArrowStyle { get; set; }
+		public UIElementButtonStyle ScrollButtonStyle { get; set; }
+		public Infragistics.Win.UltraWinTabs.TabCloseButtonAlignment TabCloseButtonAlignment { get; set; }
+		private Infragistics.Win.UltraWinTabs.TabCloseButtonVisibility tabCloseButtonVisibilityValue;
+		public Infragistics.Win.UltraWinTabs.TabCloseButtonVisibility TabCloseButtonVisibility
+		{
+			get { return this.tabCloseButtonVisibilityValue; }
+			set
+			{
+				this.tabCloseButtonVisibilityValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		private int minTabWidthValue;
+		public int MinTabWidth
+		{
+			get { return this.minTabWidthValue; }
+			set
+			{
+				this.minTabWidthValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		private int maxTabWidthValue;
+		public int MaxTabWidth
+		{
+			get { return this.maxTabWidthValue; }
+			set
+			{
+				this.maxTabWidthValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		public NavigationStyle NavigationStyle { get; set; }
+		private Infragistics.Win.UltraWinTabs.MultiRowSelectionStyle multiRowSelectionStyleValue;
+
+		/// <summary>Whether selecting a tab brings its row next to the page (MaintainRowOrder: the rows stay in order).</summary>
+		public Infragistics.Win.UltraWinTabs.MultiRowSelectionStyle MultiRowSelectionStyle
+		{
+			get { return this.multiRowSelectionStyleValue; }
+			set
+			{
+				this.multiRowSelectionStyleValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		public Appearance ActiveTabAppearance { get; set; } = new Appearance();
+		public Appearance CloseButtonAppearance { get; set; } = new Appearance();
+		public Appearance PressedCloseButtonAppearance { get; set; } = new Appearance();
+		public Appearance ScrollButtonAppearance { get; set; } = new Appearance();
+		public Appearance ScrollTrackAppearance { get; set; } = new Appearance();
+		public Appearance TabListButtonAppearance { get; set; } = new Appearance();
+
+		/// <summary>Whether the control draws with the system's themes (the stand-in's setting: UseOsThemes not False).</summary>
+		public bool UseOsThemesResolved
+		{
+			get { return this.UseOsThemes != DefaultableBoolean.False; }
+		}
+
+		/// <summary>Whether the tab layout style puts the tabs in more than one row.</summary>
+		public bool IsMultiRow
+		{
+			get
+			{
+				return this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowAutoSize
+					|| this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowTabsPerRow
+					|| this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowFixed
+					|| this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowSizeToFit;
+			}
+		}
+
+		public UltraTabControlStyle StyleResolved
+		{
+			get { return this.Style; }
+		}
+
+		/// <summary>The stand-in's active tab is its selected tab (setting it raises ActiveTabChanged).</summary>
+		public UltraTab ActiveTab
+		{
+			get { return this.SelectedTab; }
+			set { this.SelectedTab = value; }
+		}
+
+		public UltraTab SelectedTab
+		{
+			get { return this.selectedTab; }
+			set
+			{
+				if (this.selectedTab == value)
+					return;
+				if (this.ActiveTabChanging != null)
+				{
+					ActiveTabChangingEventArgs activeChanging = new ActiveTabChangingEventArgs(value);
+					this.ActiveTabChanging(this, activeChanging);
+					if (activeChanging.Cancel)
+						return;
+				}
+				if (this.SelectedTabChanging != null)
+				{
+					SelectedTabChangingEventArgs changing = new SelectedTabChangingEventArgs(value);
+					this.SelectedTabChanging(this, changing);
+					if (changing.Cancel)
+						return;
+				}
+				UltraTab previous = this.selectedTab;
+				this.selectedTab = value;
+				this.EnsureTabVisible(value);
+				this.ShowSelectedPage();
+				this.Invalidate();
+				if (this.ActiveTabChanged != null)
+					this.ActiveTabChanged(this, new ActiveTabChangedEventArgs { Tab = value });
+				if (this.SelectedTabChanged != null)
+					this.SelectedTabChanged(this, new SelectedTabChangedEventArgs { Tab = value, PreviousSelectedTab = previous });
+			}
+		}
+
+		/// <summary>Set between BeginInit and EndInit (the designer's setup).</summary>
+		private bool initializing;
+
+		internal void OnTabsChanged()
+		{
+			// During the designer's setup, and before the control is created (tabs added in code while the
+			// form is built), the first tab is taken as the selected one without events.
+			if (this.selectedTab == null && this.Tabs.Count > 0 && (this.initializing || !this.IsHandleCreated))
+				this.selectedTab = this.Tabs[0];
+			if (this.selectedTab == null && this.Tabs.Count > 0)
+				this.SelectedTab = this.Tabs[0];
+			else
+				this.ShowSelectedPage();
+			this.Invalidate();
+		}
+
+		internal void OnTabsCleared()
+		{
+			this.selectedTab = null;
+			this.Invalidate();
+		}
+
+		private void ShowSelectedPage()
+		{
+			foreach (UltraTab tab in this.Tabs)
+			{
+				if (tab.TabPage == null)
+					continue;
+				bool selected = tab == this.selectedTab && tab.Visible;
+				if (selected)
+				{
+					tab.TabPage.Bounds = this.PageBounds;
+					// The client area's appearance colours the page.
+					Color clientBack = this.AppearanceColor(new Appearance[] { this.ClientAreaAppearance }, a => a.BackColor, Color.Empty);
+					if (!clientBack.IsEmpty)
+						tab.TabPage.BackColor = clientBack;
+					tab.TabPage.BringToFront();
+					// The shared controls show on whichever page is selected.
+					foreach (Control shared in this.SharedControls)
+					{
+						// A shared control the tab excludes waits on the (hidden) shared controls page.
+						if (tab.ExcludedSharedControls.Contains(shared))
+						{
+							if (this.SharedControlsPage != null && shared.Parent != this.SharedControlsPage)
+								this.SharedControlsPage.Controls.Add(shared);
+							continue;
+						}
+						if (shared.Parent != tab.TabPage)
+							tab.TabPage.Controls.Add(shared);
+					}
+					// An empty shared controls page is hidden too, so that it does not cover the tab row.
+					if (this.SharedControlsPage != null && (this.SharedControls.Count > 0 || this.SharedControlsPage.Controls.Count == 0))
+						this.SharedControlsPage.Visible = false;
+				}
+				tab.TabPage.Visible = selected;
+			}
+		}
+
+		// The tab row: the visible tabs (a single row scrolls from its first shown tab; a multi-row layout style wraps
+		// them), then at the right end the scroll buttons, the tab list button and the header's close button. NotePage
+		// styles show no tab row: a strip over the page holds the selected tab's caption and the folded corners (ears)
+		// that turn to the previous and next tab.
+		private enum HeaderPart { Tab, New, First, PreviousPage, Previous, Thumb, Next, NextPage, Last, TabList, Close, LeftEar, RightEar }
+
+		private struct HeaderItem
+		{
+			public HeaderPart Part;
+			public UltraTab Tab;
+			public Rectangle Bounds;
+		}
+
+		/// <summary>A setting of the tab row changed: the page is placed again and the row repainted.</summary>
+		protected virtual void OnTabOrientationChanged()
+		{
+			this.OnHeaderChanged();
+		}
+
+		private void OnHeaderChanged()
+		{
+			this.ShowSelectedPage();
+			this.PerformLayout();
+			this.Invalidate();
+		}
+
+		private const int HeaderButtonWidth = 16;
+		private const int CloseGlyphWidth = 14;
+		private int firstTab;
+		private UltraTab hotTab;
+
+		private bool IsNotePage
+		{
+			get { return this.Style == UltraTabControlStyle.NotePage || this.Style == UltraTabControlStyle.NotePageFlat; }
+		}
+
+		private System.Collections.Generic.List<UltraTab> GetVisibleTabs()
+		{
+			System.Collections.Generic.List<UltraTab> visible = new System.Collections.Generic.List<UltraTab>();
+			foreach (UltraTab tab in this.Tabs)
+				if (tab.Visible)
+					visible.Add(tab);
+			return visible;
+		}
+
+		/// <summary>Whether the tabs carry a close button (CloseButtonLocation Tab, unless TabCloseButtonVisibility is Never).</summary>
+		private bool TabsHaveCloseButtons
+		{
+			get { return this.CloseButtonLocationResolved == Infragistics.Win.UltraWinTabs.TabCloseButtonLocation.Tab && this.TabCloseButtonVisibility != Infragistics.Win.UltraWinTabs.TabCloseButtonVisibility.Never; }
+		}
+
+		/// <summary>Where the close buttons show: as set, or for Default on the tabs when AllowTabClosing is on (else none).</summary>
+		private Infragistics.Win.UltraWinTabs.TabCloseButtonLocation CloseButtonLocationResolved
+		{
+			get
+			{
+				if (this.CloseButtonLocation != Infragistics.Win.UltraWinTabs.TabCloseButtonLocation.Default)
+					return this.CloseButtonLocation;
+				return this.AllowTabClosing ? Infragistics.Win.UltraWinTabs.TabCloseButtonLocation.Tab : Infragistics.Win.UltraWinTabs.TabCloseButtonLocation.None;
+			}
+		}
+
+		/// <summary>Whether the tab shows its close button now (TabCloseButtonVisibility: always, when selected, when under the mouse).</summary>
+		private bool ShowsCloseButton(UltraTab tab)
+		{
+			if (!this.TabsHaveCloseButtons)
+				return false;
+			bool selected = tab == this.selectedTab, hot = tab == this.hotTab;
+			switch (this.TabCloseButtonVisibility)
+			{
+				case Infragistics.Win.UltraWinTabs.TabCloseButtonVisibility.WhenSelected: return selected;
+				case Infragistics.Win.UltraWinTabs.TabCloseButtonVisibility.WhenHotTracked: return hot;
+				case Infragistics.Win.UltraWinTabs.TabCloseButtonVisibility.WhenSelectedOrHotTracked: return selected || hot;
+				default: return true;
+			}
+		}
+
+		/// <summary>Whether the shown tab has its close button now (not on a tab cut off at the end of the row).</summary>
+		private bool HasCloseButton(HeaderItem item)
+		{
+			return this.ShowsCloseButton(item.Tab) && (this.IsMultiRow || item.Bounds.Width >= this.GetTabWidth(item.Tab));
+		}
+
+		private int GetTabWidth(UltraTab tab)
+		{
+			bool fixedWidth = this.TabSize.Width > 0 && (this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.SingleRowFixed || this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowFixed);
+			int width = fixedWidth ? this.TabSize.Width : TextRenderer.MeasureText(tab.Text ?? string.Empty, this.Font).Width + 20 + 2 * Math.Max(0, this.TabPadding.Width) + (this.TabsHaveCloseButtons ? CloseGlyphWidth : 0);
+			if (this.MinTabWidth > 0)
+				width = Math.Max(width, this.MinTabWidth);
+			if (this.MaxTabWidth > 0)
+				width = Math.Min(width, this.MaxTabWidth);
+			return width;
+		}
+
+		/// <summary>The scroll buttons the types ask for, in their order along the row (Default: next and previous).</summary>
+		private System.Collections.Generic.List<HeaderPart> GetScrollParts()
+		{
+			Infragistics.Win.UltraWinTabs.ScrollButtonTypes types = this.ScrollButtonTypes;
+			if ((types & Infragistics.Win.UltraWinTabs.ScrollButtonTypes.Default) != 0)
+				types |= Infragistics.Win.UltraWinTabs.ScrollButtonTypes.NextPrevious;
+			System.Collections.Generic.List<HeaderPart> parts = new System.Collections.Generic.List<HeaderPart>();
+			bool firstLast = (types & Infragistics.Win.UltraWinTabs.ScrollButtonTypes.FirstLast) != 0;
+			bool page = (types & Infragistics.Win.UltraWinTabs.ScrollButtonTypes.NextPagePreviousPage) != 0;
+			bool step = (types & Infragistics.Win.UltraWinTabs.ScrollButtonTypes.NextPrevious) != 0;
+			if (firstLast) parts.Add(HeaderPart.First);
+			if (page) parts.Add(HeaderPart.PreviousPage);
+			if (step) parts.Add(HeaderPart.Previous);
+			if ((types & Infragistics.Win.UltraWinTabs.ScrollButtonTypes.Thumb) != 0) parts.Add(HeaderPart.Thumb);
+			if (step) parts.Add(HeaderPart.Next);
+			if (page) parts.Add(HeaderPart.NextPage);
+			if (firstLast) parts.Add(HeaderPart.Last);
+			return parts;
+		}
+
+		private bool TabsAtBottom
+		{
+			get { return this.TabOrientation == Infragistics.Win.UltraWinTabs.TabOrientation.BottomLeft || this.TabOrientation == Infragistics.Win.UltraWinTabs.TabOrientation.BottomRight; }
+		}
+
+		/// <summary>Whether the tabs run down the left or right side (one column, their captions horizontal).</summary>
+		private bool TabsAtSide
+		{
+			get
+			{
+				Infragistics.Win.UltraWinTabs.TabOrientation o = this.TabOrientation;
+				bool side = o == Infragistics.Win.UltraWinTabs.TabOrientation.LeftTop || o == Infragistics.Win.UltraWinTabs.TabOrientation.LeftBottom || o == Infragistics.Win.UltraWinTabs.TabOrientation.LeftTopVertical || this.TabsAtRight;
+				return side && !this.IsNotePage && this.Style != UltraTabControlStyle.Wizard;
+			}
+		}
+
+		private bool TabsAtRight
+		{
+			get { return this.TabOrientation == Infragistics.Win.UltraWinTabs.TabOrientation.RightTop || this.TabOrientation == Infragistics.Win.UltraWinTabs.TabOrientation.RightBottom; }
+		}
+
+		/// <summary>The side tabs: a column as wide as the widest caption (at most half the control), scrolled from its first
+		/// shown tab; below them a row of the buttons (scroll buttons while the tabs don't fit).</summary>
+		private System.Collections.Generic.List<HeaderItem> LayOutSideTabs(System.Collections.Generic.List<UltraTab> visible, int[] widths, int spacing, System.Collections.Generic.List<HeaderPart> buttons, int thumbWidth)
+		{
+			System.Collections.Generic.List<HeaderItem> items = new System.Collections.Generic.List<HeaderItem>();
+			int height = HeaderHeight;
+			int[] heights = Enumerable.Repeat(height, visible.Count).ToArray();
+			if (this.ScrollButtons != Infragistics.Win.UltraWinTabs.TabScrollButtons.None
+				&& (this.ScrollButtons == Infragistics.Win.UltraWinTabs.TabScrollButtons.Always || visible.Count * (height + spacing) > this.ClientSize.Height - (buttons.Count > 0 ? height : 0)))
+				buttons.InsertRange(0, this.GetScrollParts());
+			int buttonsWidth = buttons.Sum(part => part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth);
+			int column = Math.Min(Math.Max(buttonsWidth, widths.Length > 0 ? widths.Max() : 0), this.ClientSize.Width / 2);
+			int x = this.TabsAtRight ? this.ClientSize.Width - column : 0;
+			int area = Math.Max(0, this.ClientSize.Height - (buttons.Count > 0 ? height : 0));
+			this.firstTab = Math.Max(0, Math.Min(this.firstTab, this.GetLastFirstTab(heights, spacing, area)));
+			int y = 0;
+			for (int i = this.firstTab; i < visible.Count && (y == 0 || y + height <= area); i++)
+			{
+				items.Add(new HeaderItem { Part = HeaderPart.Tab, Tab = visible[i], Bounds = new Rectangle(x, y, column, height) });
+				y += height + spacing;
+			}
+			int buttonX = x;
+			foreach (HeaderPart part in buttons)
+			{
+				int width = part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth;
+				items.Add(new HeaderItem { Part = part, Bounds = new Rectangle(buttonX, this.ClientSize.Height - height + 2, width, height - 4) });
+				buttonX += width;
+			}
+			return items;
+		}
+
+		/// <summary>The width of the column of side tabs.</summary>
+		private int TabColumnWidth
+		{
+			get
+			{
+				System.Collections.Generic.List<HeaderItem> items = this.LayOutHeader();
+				return items.Count == 0 ? 0 : items.Max(item => item.Bounds.Right) - items.Min(item => item.Bounds.X);
+			}
+		}
+
+		/// <summary>The tab row laid out as it shows: along the bottom for a bottom tab orientation.</summary>
+		private System.Collections.Generic.List<HeaderItem> GetHeaderLayout()
+		{
+			System.Collections.Generic.List<HeaderItem> items = this.LayOutHeader();
+			if (this.TabsAtBottom && !this.IsNotePage)
+			{
+				int offset = this.ClientSize.Height - this.TabRowsHeight;
+				for (int i = 0; i < items.Count; i++)
+				{
+					HeaderItem item = items[i];
+					item.Bounds.Offset(0, offset);
+					items[i] = item;
+				}
+			}
+			return items;
+		}
+
+		/// <summary>The tabs (a single row from the first tab scrolled to) and the buttons of the tab row, or the note-page strip
+		/// (none for the Wizard style, whose pages are turned by code).</summary>
+		private System.Collections.Generic.List<HeaderItem> LayOutHeader()
+		{
+			System.Collections.Generic.List<HeaderItem> items = new System.Collections.Generic.List<HeaderItem>();
+			System.Collections.Generic.List<UltraTab> visible = this.GetVisibleTabs();
+			if (this.Style == UltraTabControlStyle.Wizard)
+				return items;
+			if (this.IsNotePage)
+			{
+				int index = visible.IndexOf(this.selectedTab);
+				if (index > 0)
+					items.Add(new HeaderItem { Part = HeaderPart.LeftEar, Bounds = new Rectangle(0, 0, NotePageStripHeight, NotePageStripHeight) });
+				if (index < visible.Count - 1)
+					items.Add(new HeaderItem { Part = HeaderPart.RightEar, Bounds = new Rectangle(this.ClientSize.Width - NotePageStripHeight, 0, NotePageStripHeight, NotePageStripHeight) });
+				return items;
+			}
+			int[] widths = visible.ConvertAll(this.GetTabWidth).ToArray();
+			int spacing = this.InterTabSpacing.IsDefault ? 0 : this.InterTabSpacing.Value;
+			int total = 0;
+			foreach (int width in widths)
+				total += width + spacing;
+			// The buttons right of the tabs: the list and close buttons where asked, the scroll buttons while the tabs don't fit.
+			System.Collections.Generic.List<HeaderPart> buttons = new System.Collections.Generic.List<HeaderPart>();
+			if (this.ShowTabListButton == DefaultableBoolean.True)
+				buttons.Add(HeaderPart.TabList);
+			if (this.CloseButtonLocationResolved == Infragistics.Win.UltraWinTabs.TabCloseButtonLocation.HeaderArea)
+				buttons.Add(HeaderPart.Close);
+			int thumbWidth = this.ScrollTrackExtent > 0 ? this.ScrollTrackExtent : 60;
+			if (this.TabsAtSide)
+				return this.LayOutSideTabs(visible, widths, spacing, buttons, thumbWidth);
+			if (!this.IsMultiRow && this.ScrollButtons != Infragistics.Win.UltraWinTabs.TabScrollButtons.None)
+			{
+				if (this.ScrollButtons == Infragistics.Win.UltraWinTabs.TabScrollButtons.Always || total > this.ClientSize.Width - buttons.Count * HeaderButtonWidth)
+					buttons.InsertRange(0, this.GetScrollParts());
+			}
+			int buttonsWidth = 0;
+			foreach (HeaderPart part in buttons)
+				buttonsWidth += part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth;
+			int area = Math.Max(0, this.ClientSize.Width - buttonsWidth - (buttonsWidth > 0 ? 2 : 0));
+			int x = 0, y = 0;
+			bool perRow = this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowTabsPerRow && this.TabsPerRow > 0;
+			if (this.IsMultiRow)
+				this.firstTab = 0;
+			else
+				this.firstTab = Math.Max(0, Math.Min(this.firstTab, this.GetLastFirstTab(widths, spacing, area)));
+			for (int i = this.firstTab; i < visible.Count; i++)
+			{
+				int width = perRow ? Math.Max(1, area / this.TabsPerRow) : widths[i];
+				if (this.IsMultiRow && i > 0 && (perRow ? i % this.TabsPerRow == 0 : x + width > area))
+				{
+					x = 0;
+					y += HeaderHeight + (this.InterRowSpacing.IsDefault ? 0 : this.InterRowSpacing.Value);
+				}
+				if (!this.IsMultiRow && (x >= area || this.ShowPartialTabs == DefaultableBoolean.False && x > 0 && x + width > area))
+					break;
+				items.Add(new HeaderItem { Part = HeaderPart.Tab, Tab = visible[i], Bounds = new Rectangle(x, y, this.IsMultiRow ? width : Math.Min(width, area - x), HeaderHeight) });
+				x += width + spacing;
+			}
+			if (this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Default && this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Hidden && x + HeaderHeight + 2 <= Math.Max(area, this.IsMultiRow ? this.ClientSize.Width : 0))
+				items.Add(new HeaderItem { Part = HeaderPart.New, Bounds = new Rectangle(x + 2, y, HeaderHeight, HeaderHeight) });
+			if (this.IsMultiRow && this.MultiRowSelectionStyle != Infragistics.Win.UltraWinTabs.MultiRowSelectionStyle.MaintainRowOrder)
+				this.MoveSelectedRowNextToPage(items);
+			int buttonX = this.ClientSize.Width - buttonsWidth;
+			foreach (HeaderPart part in buttons)
+			{
+				int width = part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth;
+				items.Add(new HeaderItem { Part = part, Bounds = new Rectangle(buttonX, 2, width, HeaderHeight - 4) });
+				buttonX += width;
+			}
+			return items;
+		}
+
+		/// <summary>Moves the selected tab's row next to the page (the last row, or the first for tabs below the page); the rows
+		/// between close up.</summary>
+		private void MoveSelectedRowNextToPage(System.Collections.Generic.List<HeaderItem> items)
+		{
+			System.Collections.Generic.List<int> rows = items.Select(item => item.Bounds.Y).Distinct().OrderBy(y => y).ToList();
+			HeaderItem selected = items.Find(item => item.Part == HeaderPart.Tab && item.Tab == this.selectedTab);
+			if (selected.Tab == null || rows.Count < 2)
+				return;
+			System.Collections.Generic.List<int> order = new System.Collections.Generic.List<int>(rows);
+			order.Remove(selected.Bounds.Y);
+			order.Insert(this.TabsAtBottom ? 0 : order.Count, selected.Bounds.Y);
+			for (int i = 0; i < items.Count; i++)
+			{
+				HeaderItem item = items[i];
+				item.Bounds.Y = rows[order.IndexOf(item.Bounds.Y)];
+				items[i] = item;
+			}
+		}
+
+		/// <summary>The highest first tab of a single row: the one from which the rest of the tabs fit the area.</summary>
+		private int GetLastFirstTab(int[] widths, int spacing, int area)
+		{
+			int used = 0;
+			for (int i = widths.Length - 1; i >= 0; i--)
+			{
+				used += widths[i] + spacing;
+				if (used - spacing > area)
+					return Math.Min(widths.Length - 1, i + 1);
+			}
+			return 0;
+		}
+
+		private const int NotePageStripHeight = 18;
+
+		/// <summary>The page's bounds: the page area inside the tab page margins.</summary>
+		internal Rectangle PageBounds
+		{
+			get
+			{
+				Rectangle area = this.PageArea;
+				TabPageMargins margins = this.TabPageMargins;
+				int left = Math.Max(0, margins.Left), top = Math.Max(0, margins.Top);
+				return new Rectangle(area.X + left, area.Y + top, Math.Max(0, area.Width - left - Math.Max(0, margins.Right)), Math.Max(0, area.Height - top - Math.Max(0, margins.Bottom)));
+			}
+		}
+
+		/// <summary>The page area: the control less the tab rows (above it, or below for a bottom tab orientation), the
+		/// column of side tabs, the note-page strip, or nothing for the Wizard style.</summary>
+		private Rectangle PageArea
+		{
+			get
+			{
+				if (this.TabsAtSide)
+				{
+					int column = this.TabColumnWidth;
+					return new Rectangle((this.TabsAtRight ? 0 : column) + 1, 1, Math.Max(0, this.Width - column - 2), Math.Max(0, this.Height - 2));
+				}
+				int rows = this.IsNotePage ? NotePageStripHeight : this.Style == UltraTabControlStyle.Wizard ? 0 : this.TabRowsHeight;
+				int top = this.TabsAtBottom && !this.IsNotePage ? 0 : rows;
+				return new Rectangle(1, top + 1, Math.Max(0, this.Width - 2), Math.Max(0, this.Height - rows - 2));
+			}
+		}
+
+		/// <summary>The height of the tab caption rows beside the page.</summary>
+		private int TabRowsHeight
+		{
+			get
+			{
+				int bottom = HeaderHeight;
+				foreach (HeaderItem item in this.LayOutHeader())
+					bottom = Math.Max(bottom, item.Bounds.Bottom);
+				return bottom;
+			}
+		}
+
+		/// <summary>A layout (touch metrics change the tabs' height) puts the selected page in its bounds again.</summary>
+		protected override void OnLayout(LayoutEventArgs e)
+		{
+			base.OnLayout(e);
+			if (this.selectedTab != null && this.selectedTab.TabPage != null)
+			{
+				Rectangle bounds = this.PageBounds;
+				if (this.selectedTab.TabPage.Bounds != bounds)
+					this.selectedTab.TabPage.Bounds = bounds;
+			}
+		}
+
+		protected override void OnResize(EventArgs e)
+		{
+			base.OnResize(e);
+			this.ShowSelectedPage();
+			if (this.TabPageResized != null && this.selectedTab != null && this.selectedTab.TabPage != null)
+				this.TabPageResized(this, new TabPageResizedEventArgs(this.selectedTab.TabPage));
+		}
+
+		protected override void OnPaint(PaintEventArgs e)
+		{
+			base.OnPaint(e);
+			if (this.IsNotePage)
+			{
+				// The note page: a raised border (none for NotePageFlat), the selected tab's caption, and folded corners.
+				if (this.Style == UltraTabControlStyle.NotePage)
+					ControlPaint.DrawBorder3D(e.Graphics, this.ClientRectangle, Border3DStyle.Raised);
+				if (this.selectedTab != null)
+					TextRenderer.DrawText(e.Graphics, this.selectedTab.Text, this.Font, new Rectangle(NotePageStripHeight, 0, Math.Max(0, this.ClientSize.Width - 2 * NotePageStripHeight), NotePageStripHeight), this.ForeColor, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
+			}
+			System.Collections.Generic.List<HeaderItem> layout = this.GetHeaderLayout();
+			// The tab header area (beside the page) in its appearance's back colour.
+			Color headerBack = this.AppearanceColor(new Appearance[] { this.TabHeaderAreaAppearance }, a => a.BackColor, Color.Empty);
+			if (!headerBack.IsEmpty && !this.IsNotePage)
+				using (SolidBrush brush = new SolidBrush(headerBack))
+					e.Graphics.FillRectangle(brush, this.ClientRectangle);
+			foreach (HeaderItem item in layout)
+			{
+				Rectangle bounds = item.Bounds;
+				switch (item.Part)
+				{
+					case HeaderPart.Tab:
+						// The tab's colours: the selected tab's (or active tab's), the hot-tracked tab's, else the tabs' appearance.
+						bool selected = item.Tab == this.selectedTab;
+						bool hot = !selected && item.Tab == this.hotTab && this.UseHotTracking == DefaultableBoolean.True;
+						Appearance[] looks = selected ? new Appearance[] { this.SelectedTabAppearance, this.ActiveTabAppearance, this.Appearance } : hot ? new Appearance[] { this.HotTrackAppearance, this.Appearance } : new Appearance[] { this.Appearance };
+						Color fore = this.AppearanceColor(looks, a => a.ForeColor, this.ForeColor);
+						using (SolidBrush back = new SolidBrush(this.AppearanceColor(looks, a => a.BackColor, selected ? SystemColors.Window : hot ? SystemColors.ControlLight : SystemColors.Control)))
+							e.Graphics.FillRectangle(back, bounds);
+						e.Graphics.DrawRectangle(SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
+						Rectangle textBounds = bounds;
+						if (this.TabsHaveCloseButtons)
+						{
+							textBounds.Width -= CloseGlyphWidth;
+							if (this.HasCloseButton(item))
+								DrawCross(e.Graphics, GetTabCloseBounds(bounds), fore);
+						}
+						TextRenderer.DrawText(e.Graphics, item.Tab.Text, this.Font, textBounds, fore, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis | TextFormatFlags.SingleLine);
+						break;
+					case HeaderPart.New:
+						e.Graphics.DrawRectangle(SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
+						TextRenderer.DrawText(e.Graphics, "+", this.Font, bounds, this.ForeColor, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter);
+						break;
+					case HeaderPart.Thumb:
+						e.Graphics.FillRectangle(SystemBrushes.ControlLight, bounds);
+						e.Graphics.DrawRectangle(SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
+						ControlPaint.DrawButton(e.Graphics, this.GetThumbBounds(bounds, layout.Count(other => other.Part == HeaderPart.Tab)), ButtonState.Normal);
+						break;
+					case HeaderPart.Close:
+						ControlPaint.DrawButton(e.Graphics, bounds, ButtonState.Normal);
+						DrawCross(e.Graphics, Rectangle.Inflate(bounds, -3, -3), this.ForeColor);
+						break;
+					case HeaderPart.TabList:
+						ControlPaint.DrawComboButton(e.Graphics, bounds, ButtonState.Normal);
+						break;
+					case HeaderPart.LeftEar:
+					case HeaderPart.RightEar:
+						// A folded corner: the triangle cut off the page's top corner.
+						Point[] fold = item.Part == HeaderPart.LeftEar
+							? new Point[] { new Point(bounds.Left, bounds.Bottom), new Point(bounds.Right, bounds.Top), new Point(bounds.Right, bounds.Bottom) }
+							: new Point[] { new Point(bounds.Left, bounds.Top), new Point(bounds.Right, bounds.Bottom), new Point(bounds.Left, bounds.Bottom) };
+						e.Graphics.FillPolygon(SystemBrushes.ControlLightLight, fold);
+						e.Graphics.DrawPolygon(SystemPens.ControlDark, fold);
+						break;
+					default:
+						ControlPaint.DrawButton(e.Graphics, bounds, ButtonState.Normal);
+						DrawScrollGlyph(e.Graphics, bounds, item.Part, this.ForeColor);
+						break;
+				}
+			}
+		}
+
+		/// <summary>The appearances drawn with so far: a change of one draws the control again.</summary>
+		private readonly System.Collections.Generic.HashSet<AppearanceBase> drawnAppearances = new System.Collections.Generic.HashSet<AppearanceBase>();
+
+		/// <summary>The first colour set in the appearances, else the fallback.</summary>
+		private Color AppearanceColor(Appearance[] appearances, Func<Appearance, Color> color, Color fallback)
+		{
+			foreach (Appearance appearance in appearances)
+			{
+				if (appearance == null)
+					continue;
+				if (this.drawnAppearances.Add(appearance))
+					appearance.Changed += (sender, args) =>
+					{
+						this.ShowSelectedPage();
+						this.Invalidate();
+					};
+				if (!color(appearance).IsEmpty)
+					return color(appearance);
+			}
+			return fallback;
+		}
+
+		private static Rectangle GetTabCloseBounds(Rectangle tabBounds)
+		{
+			return new Rectangle(tabBounds.Right - CloseGlyphWidth - 2, tabBounds.Y + (tabBounds.Height - CloseGlyphWidth) / 2 + 2, CloseGlyphWidth - 4, CloseGlyphWidth - 4);
+		}
+
+		/// <summary>A scroll button's arrow: one (next/previous), two (a page) or one against a bar (first/last).</summary>
+		private static void DrawScrollGlyph(Graphics graphics, Rectangle bounds, HeaderPart part, Color color)
+		{
+			bool back = part == HeaderPart.First || part == HeaderPart.PreviousPage || part == HeaderPart.Previous;
+			int direction = back ? -1 : 1;
+			int cx = bounds.X + bounds.Width / 2, cy = bounds.Y + bounds.Height / 2;
+			int[] offsets = part == HeaderPart.PreviousPage || part == HeaderPart.NextPage ? new int[] { -2, 2 } : new int[] { 0 };
+			using (SolidBrush brush = new SolidBrush(color))
+			{
+				foreach (int offset in offsets)
+				{
+					int tip = cx + offset + 2 * direction;
+					graphics.FillPolygon(brush, new Point[] { new Point(tip, cy), new Point(tip - 4 * direction, cy - 4), new Point(tip - 4 * direction, cy + 4) });
+				}
+				if (part == HeaderPart.First || part == HeaderPart.Last)
+					graphics.FillRectangle(brush, cx + 3 * direction - (back ? 1 : 0), cy - 4, 2, 9);
+			}
+		}
+
+		private static void DrawCross(Graphics graphics, Rectangle bounds, Color color)
+		{
+			using (Pen pen = new Pen(color, 2))
+			{
+				graphics.DrawLine(pen, bounds.Left, bounds.Top, bounds.Right, bounds.Bottom);
+				graphics.DrawLine(pen, bounds.Left, bounds.Bottom, bounds.Right, bounds.Top);
+			}
+		}
+
+		/// <summary>The thumb in the scroll track: as wide as the share of the tabs shown, placed by the first tab shown.</summary>
+		private Rectangle GetThumbBounds(Rectangle track, int shown)
+		{
+			int count = Math.Max(1, this.GetVisibleTabs().Count);
+			int width = Math.Max(8, track.Width * Math.Max(1, shown) / count);
+			int x = count > shown ? (track.Width - width) * this.firstTab / Math.Max(1, count - shown) : 0;
+			return new Rectangle(track.X + Math.Min(x, track.Width - width), track.Y, width, track.Height);
+		}
+
+		/// <summary>Scrolls the single tab row to the first tab given (TabScrolling can cancel; TabScrolled follows).</summary>
+		private void ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType type, int firstTab)
+		{
+			// The row scrolls no further than to the first tab from which the rest fit (the layout keeps it there).
+			int previous = this.firstTab;
+			this.firstTab = Math.Max(0, firstTab);
+			this.LayOutHeader();
+			firstTab = this.firstTab;
+			this.firstTab = previous;
+			if (firstTab == previous)
+				return;
+			TabScrollingEventArgs scrolling = new TabScrollingEventArgs(type);
+			if (this.TabScrolling != null)
+				this.TabScrolling(this, scrolling);
+			if (scrolling.Cancel)
+				return;
+			this.firstTab = firstTab;
+			this.ShowSelectedPage();
+			this.Invalidate();
+			if (this.TabScrolled != null)
+				this.TabScrolled(this, new TabScrolledEventArgs(type));
+		}
+
+		/// <summary>Scrolls the single tab row so that the tab shows whole (where it can).</summary>
+		private void EnsureTabVisible(UltraTab tab)
+		{
+			int index = this.GetVisibleTabs().IndexOf(tab);
+			if (index < 0 || this.IsMultiRow || this.IsNotePage)
+				return;
+			if (index < this.firstTab)
+				this.firstTab = index;
+			for (int guard = 0; guard < this.Tabs.Count; guard++)
+			{
+				System.Collections.Generic.List<HeaderItem> layout = this.GetHeaderLayout();
+				HeaderItem shown = layout.Find(item => item.Part == HeaderPart.Tab && item.Tab == tab);
+				if (shown.Tab != null && (this.TabsAtSide || shown.Bounds.Width >= this.GetTabWidth(tab)) || this.firstTab >= index)
+					break;
+				this.firstTab++;
+			}
+		}
+
+		/// <summary>Hides the tab (its close button); the next visible tab, else the one before, is selected in its place.</summary>
+		private void CloseTab(UltraTab tab)
+		{
+			if (tab != null)
+				tab.Visible = false;
+		}
+
+		/// <summary>Called when a tab is shown or hidden: a hidden selected tab hands the selection on.</summary>
+		internal void OnTabVisibleChanged(UltraTab tab)
+		{
+			if (tab == this.selectedTab && !tab.Visible)
+			{
+				System.Collections.Generic.List<UltraTab> tabs = new System.Collections.Generic.List<UltraTab>(this.Tabs);
+				int index = tabs.IndexOf(tab);
+				UltraTab next = tabs.Skip(index + 1).FirstOrDefault(t => t.Visible) ?? tabs.Take(index).LastOrDefault(t => t.Visible);
+				if (next != null)
+					this.SelectedTab = next;
+			}
+			this.ShowSelectedPage();
+			this.Invalidate();
+		}
+
+		/// <summary>The tab list menu while it is open.</summary>
+		private ContextMenuStrip tabListMenu;
+
+		/// <summary>A menu of the visible tabs under the tab list button; a pick selects the tab.</summary>
+		private void ShowTabList(Rectangle button)
+		{
+			ContextMenuStrip menu = this.tabListMenu = new ContextMenuStrip();
+			foreach (UltraTab tab in this.GetVisibleTabs())
+			{
+				UltraTab picked = tab;
+				ToolStripMenuItem item = new ToolStripMenuItem(tab.Text) { Checked = tab == this.selectedTab };
+				item.Click += (sender, args) => this.SelectedTab = picked;
+				menu.Items.Add(item);
+			}
+			menu.Closed += (sender, args) =>
+			{
+				this.tabListMenu = null;
+				this.BeginInvoke(new Action(menu.Dispose));
+			};
+			menu.Show(this, new Point(button.Left, button.Bottom));
+		}
+
+		public event AfterNewTabButtonClickedEventHandler AfterNewTabButtonClicked;
+		public Infragistics.Win.UltraWinTabs.NewTabButtonLocation NewTabButtonLocation { get; set; }
+		private bool allowTabClosing;
+
+		/// <summary>Whether tabs may be closed where the close button location is left at Default (their close buttons then show).</summary>
+		public bool AllowTabClosing
+		{
+			get { return this.allowTabClosing; }
+			set
+			{
+				this.allowTabClosing = value;
+				this.OnHeaderChanged();
+			}
+		}
+		private Infragistics.Win.UltraWinTabs.TabScrollButtons scrollButtonsValue;
+		public Infragistics.Win.UltraWinTabs.TabScrollButtons ScrollButtons
+		{
+			get { return this.scrollButtonsValue; }
+			set
+			{
+				this.scrollButtonsValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		private int scrollTrackExtentValue;
+		public int ScrollTrackExtent
+		{
+			get { return this.scrollTrackExtentValue; }
+			set
+			{
+				this.scrollTrackExtentValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		private DefaultableBoolean showPartialTabs;
+
+		/// <summary>Whether a tab cut off at the end of a single row shows (False: the row ends with the last whole tab).</summary>
+		public DefaultableBoolean ShowPartialTabs
+		{
+			get { return this.showPartialTabs; }
+			set
+			{
+				this.showPartialTabs = value;
+				this.OnHeaderChanged();
+			}
+		}
+
+		/// <summary>The new tab button, after the last tab shown, where the location shows one (else empty).</summary>
+		private Rectangle NewTabButtonRectangle
+		{
+			get { return this.GetHeaderLayout().Find(item => item.Part == HeaderPart.New).Bounds; }
+		}
+
+		/// <summary>What a click on the new tab button does: adds a tab, selects it and raises AfterNewTabButtonClicked.</summary>
+		internal void OnNewTabButtonClick()
+		{
+			UltraTab tab = this.Tabs.Add(null, string.Empty);
+			this.SelectedTab = tab;
+			if (this.AfterNewTabButtonClicked != null)
+				this.AfterNewTabButtonClicked(this, new TabEventArgs(tab));
+			this.Invalidate();
+		}
+
+		/// <summary>A click on a tab selects it (on its close button: closes it); on a scroll button scrolls the tab row
+		/// (by a tab, a page of tabs, to the first or last, or to the thumb track's point); on the tab list button lists
+		/// the tabs; on the header's close button closes the selected tab; on a note page's ear turns to the previous or
+		/// next tab; on the new tab button adds a tab.</summary>
+		protected override void OnMouseDown(MouseEventArgs e)
+		{
+			base.OnMouseDown(e);
+			if (e.Button != MouseButtons.Left)
+				return;
+			System.Collections.Generic.List<UltraTab> visible = this.GetVisibleTabs();
+			System.Collections.Generic.List<HeaderItem> layout = this.GetHeaderLayout();
+			int page = Math.Max(1, layout.Count(item => item.Part == HeaderPart.Tab) - 1);
+			int selectedIndex = visible.IndexOf(this.selectedTab);
+			foreach (HeaderItem item in layout)
+			{
+				if (!item.Bounds.Contains(e.Location))
+					continue;
+				switch (item.Part)
+				{
+					case HeaderPart.Tab:
+						if (this.HasCloseButton(item) && GetTabCloseBounds(item.Bounds).Contains(e.Location))
+							this.CloseTab(item.Tab);
+						else
+						{
+							this.SelectedTab = item.Tab;
+							if (this.AllowTabMoving)
+							{
+								this.movingTab = item.Tab;
+								this.movingFrom = e.Location;
+							}
+						}
+						break;
+					case HeaderPart.New:
+						this.OnNewTabButtonClick();
+						break;
+					case HeaderPart.First:
+						this.ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType.First, 0);
+						break;
+					case HeaderPart.PreviousPage:
+						this.ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType.PreviousPage, this.firstTab - page);
+						break;
+					case HeaderPart.Previous:
+						this.ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType.Previous, this.firstTab - 1);
+						break;
+					case HeaderPart.Next:
+						this.ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType.Next, this.firstTab + 1);
+						break;
+					case HeaderPart.NextPage:
+						this.ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType.NextPage, this.firstTab + page);
+						break;
+					case HeaderPart.Last:
+						this.ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType.Last, visible.Count);
+						break;
+					case HeaderPart.Thumb:
+						// A press on the thumb grabs it (dragging scrolls); beside it, pages toward the press.
+						Rectangle thumb = this.GetThumbBounds(item.Bounds, layout.Count(other => other.Part == HeaderPart.Tab));
+						if (thumb.Contains(e.Location))
+						{
+							this.thumbGrab = e.X - thumb.X;
+							this.Capture = true;
+						}
+						else if (e.X < thumb.X)
+							this.ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType.PreviousPage, this.firstTab - page);
+						else
+							this.ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType.NextPage, this.firstTab + page);
+						break;
+					case HeaderPart.TabList:
+						this.ShowTabList(item.Bounds);
+						break;
+					case HeaderPart.Close:
+						this.CloseTab(this.selectedTab);
+						break;
+					case HeaderPart.LeftEar:
+						this.SelectedTab = visible[selectedIndex - 1];
+						break;
+					case HeaderPart.RightEar:
+						this.SelectedTab = visible[selectedIndex + 1];
+						break;
+				}
+				return;
+			}
+		}
+
+		/// <summary>Where the dragged thumb was grabbed (from its left edge); -1 while no thumb is dragged.</summary>
+		private int thumbGrab = -1;
+
+		/// <summary>Dragging the thumb scrolls the tabs to the first tab its place stands for.</summary>
+		private void DragThumb(int mouseX)
+		{
+			System.Collections.Generic.List<HeaderItem> layout = this.GetHeaderLayout();
+			HeaderItem track = layout.Find(item => item.Part == HeaderPart.Thumb);
+			int shown = layout.Count(item => item.Part == HeaderPart.Tab);
+			int count = this.GetVisibleTabs().Count;
+			if (track.Bounds.Width == 0 || count <= shown)
+				return;
+			int range = track.Bounds.Width - this.GetThumbBounds(track.Bounds, shown).Width;
+			int first = range <= 0 ? 0 : (int)Math.Round((double)(mouseX - this.thumbGrab - track.Bounds.X) * (count - shown) / range);
+			first = Math.Max(0, Math.Min(first, count - 1));
+			if (first != this.firstTab)
+				this.ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType.ThumbPosition, first);
+		}
+
+		/// <summary>The tab pressed while tabs may be moved: released over another tab, it moves to that tab's place.</summary>
+		private UltraTab movingTab;
+		private Point movingFrom;
+
+		/// <summary>Moves the tab to the place of the other (TabMoving can cancel; TabMoved follows).</summary>
+		private void MoveTab(UltraTab tab, UltraTab place)
+		{
+			TabMovingEventArgs moving = new TabMovingEventArgs(tab);
+			if (this.TabMoving != null)
+				this.TabMoving(this, moving);
+			if (moving.Cancel)
+				return;
+			this.Tabs.Move(tab, this.Tabs.IndexOf(place));
+			this.EnsureTabVisible(tab);
+			this.Invalidate();
+			if (this.TabMoved != null)
+				this.TabMoved(this, new TabMovedEventArgs(tab));
+		}
+
+		protected override void OnMouseUp(MouseEventArgs e)
+		{
+			base.OnMouseUp(e);
+			UltraTab moving = this.movingTab;
+			this.movingTab = null;
+			if (moving != null && (Math.Abs(e.X - this.movingFrom.X) > SystemInformation.DragSize.Width || Math.Abs(e.Y - this.movingFrom.Y) > SystemInformation.DragSize.Height))
+			{
+				HeaderItem place = this.GetHeaderLayout().Find(item => item.Part == HeaderPart.Tab && item.Bounds.Contains(e.Location));
+				if (place.Tab != null && place.Tab != moving)
+					this.MoveTab(moving, place.Tab);
+			}
+			if (this.thumbGrab >= 0)
+			{
+				this.thumbGrab = -1;
+				this.Capture = false;
+			}
+		}
+
+		/// <summary>The tab under the mouse is hot tracked (its close button shows where the visibility asks); a grabbed thumb follows the mouse.</summary>
+		protected override void OnMouseMove(MouseEventArgs e)
+		{
+			base.OnMouseMove(e);
+			if (this.thumbGrab >= 0 && e.Button == MouseButtons.Left)
+			{
+				this.DragThumb(e.X);
+				return;
+			}
+			HeaderItem hot = this.GetHeaderLayout().Find(item => item.Part == HeaderPart.Tab && item.Bounds.Contains(e.Location));
+			if (hot.Tab != this.hotTab)
+			{
+				this.hotTab = hot.Tab;
+				this.Invalidate();
+			}
+		}
+
+		protected override void OnMouseLeave(EventArgs e)
+		{
+			base.OnMouseLeave(e);
+			if (this.hotTab != null)
+			{
+				this.hotTab = null;
+				this.Invalidate();
+			}
+		}
+
+		public void BeginInit()
+		{
+			this.initializing = true;
+		}
+
+		public void EndInit()
+		{
+			this.initializing = false;
+			this.ShowSelectedPage();
+		}
+		/// <summary>Batches changes until EndUpdate (the stand-in lays out at once, so nothing is held).</summary>
+		public void BeginUpdate()
+		{
+		}
+
+		public void EndUpdate()
+		{
+			this.ShowSelectedPage();
+		}
+
+		private int tabsPerRowValue;
+		public int TabsPerRow
+		{
+			get { return this.tabsPerRowValue; }
+			set
+			{
+				this.tabsPerRowValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+		public int MaxVisibleTabRows { get; set; }
+		private DefaultableInteger interRowSpacingValue;
+
+		/// <summary>The space between the rows of a multi-row layout.</summary>
+		public DefaultableInteger InterRowSpacing
+		{
+			get { return this.interRowSpacingValue; }
+			set
+			{
+				this.interRowSpacingValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+
+		private System.Drawing.Size tabPaddingValue;
+
+		/// <summary>The space around a tab's caption, each side.</summary>
+		public System.Drawing.Size TabPadding
+		{
+			get { return this.tabPaddingValue; }
+			set
+			{
+				this.tabPaddingValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+
 		private Rectangle? tabHeaderAreaRect;
 		private TabManager tabManager;
 		private KeyActionMappingsBase keyActionMappings;
-
-		public abstract UltraTabsCollection Tabs { get; }
-		public abstract UltraTab SelectedTab { get; set; }
-
-		/// <summary>The style the control is drawn in.</summary>
-		public abstract UltraTabControlStyle StyleResolved { get; }
 
 		private TabOrientation tabOrientation;
 
@@ -28,11 +1198,6 @@ namespace Infragistics.Win.UltraWinTabControl
 				this.tabOrientation = value;
 				this.OnTabOrientationChanged();
 			}
-		}
-
-		protected virtual void OnTabOrientationChanged()
-		{
-			this.Invalidate();
 		}
 
 		/// <summary>Blank 10 by 10 images until set.</summary>

@@ -6,19 +6,8 @@ using Infragistics.Win.UltraWinTabs;
 
 namespace Infragistics.Win.UltraWinTabControl
 {
-	public class UltraTabStripControl : UltraTabControl
+	public class UltraTabStripControl : UltraTabControlBase
 	{
-		private const int HeaderHeight = 22;
-
-		private Appearance appearance;
-
-		/// <summary>The appearance of the tabs, made on first use.</summary>
-		public Appearance Appearance
-		{
-			get { return this.appearance ?? (this.appearance = new Appearance()); }
-			set { this.appearance = value; }
-		}
-
 		private object dataSource;
 		private string dataMember = string.Empty;
 
@@ -62,9 +51,6 @@ namespace Infragistics.Win.UltraWinTabControl
 				this.Tabs.Add(null, text == null ? string.Empty : text.ToString());
 			}
 		}
-
-		public Size ImageSize { get; set; }
-		public TabLayoutStyle TabLayoutStyle { get; set; }
 
 		/// <summary>The shared controls page fills the area below the tab row.</summary>
 		protected override void OnLayout(LayoutEventArgs e)

@@ -7,9 +7,9 @@ namespace Infragistics.Win.UltraWinTabControl
 	public class UltraTabsCollection : IEnumerable<UltraTab>
 	{
 		private readonly List<UltraTab> tabs = new List<UltraTab>();
-		private readonly UltraTabControl owner;
+		private readonly UltraTabControlBase owner;
 
-		internal UltraTabsCollection(UltraTabControl owner)
+		internal UltraTabsCollection(UltraTabControlBase owner)
 		{
 			this.owner = owner;
 		}
@@ -72,6 +72,13 @@ namespace Infragistics.Win.UltraWinTabControl
 			}
 			this.tabs.Clear();
 			this.owner.OnTabsCleared();
+		}
+
+		/// <summary>Puts the tab at the index (a tab moved by the mouse).</summary>
+		internal void Move(UltraTab tab, int index)
+		{
+			this.tabs.Remove(tab);
+			this.tabs.Insert(index, tab);
 		}
 
 		public void AddRange(UltraTab[] tabs)

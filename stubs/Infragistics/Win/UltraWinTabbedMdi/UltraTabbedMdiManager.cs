@@ -373,6 +373,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		private void UnhookForm(Form form)
 		{
 			form.VisibleChanged -= this.OnChildVisibleChanged;
+			form.GotFocus -= this.OnChildGotFocus;
 			form.TextChanged -= this.OnChildTextChanged;
 			form.FormClosing -= this.OnChildFormClosing;
 			form.FormClosed -= this.OnChildFormClosed;
@@ -436,6 +437,14 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 				this.HideTab(tab);
 		}
 
+		/// <summary>A child given the focus (Focus()) becomes the active one, its tab brought forward: Mono activates no MDI child on Focus() or Show().</summary>
+		private void OnChildGotFocus(object sender, System.EventArgs e)
+		{
+			MdiTab tab = this.TabFromForm((Form)sender);
+			if (tab != null && tab.TabGroup != null && this.mdiParent.ActiveMdiChild != tab.Form)
+				this.ActivateTab(tab);
+		}
+
 		private void OnMdiChildActivate(object sender, System.EventArgs e)
 		{
 			MdiTab tab = this.ActiveTab;
@@ -468,6 +477,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			this.tabs.Add(tab);
 			this.HookSettings(tab.Settings);
 			form.VisibleChanged += this.OnChildVisibleChanged;
+			form.GotFocus += this.OnChildGotFocus;
 			form.TextChanged += this.OnChildTextChanged;
 			form.FormClosing += this.OnChildFormClosing;
 			form.FormClosed += this.OnChildFormClosed;

@@ -29,6 +29,8 @@ namespace Infragistics.Win.UltraWinToolbars
 				if (value == this.selectedIndex)
 					return;
 				this.selectedIndex = value;
+				// The edit portion shows the chosen item's text from now on.
+				this.text = null;
 				if (this.ToolbarsManager != null)
 					this.ToolbarsManager.RaiseToolValueChanged(this);
 			}
@@ -44,16 +46,32 @@ namespace Infragistics.Win.UltraWinToolbars
 				if (this.text != null)
 					return this.text;
 				return this.ValueList != null && this.selectedIndex >= 0 && this.selectedIndex < this.ValueList.ValueListItems.Count
-					? this.ValueList.ValueListItems[this.selectedIndex].DisplayText : string.Empty;
+					? ItemText(this.ValueList.ValueListItems[this.selectedIndex]) : string.Empty;
 			}
 			set
 			{
 				if (value == this.text)
 					return;
 				this.text = value;
+				// The chosen item is the one of that text (none where no item has it); the shown combo shows the text.
+				this.selectedIndex = -1;
+				for (int i = 0; i < this.ValueList.ValueListItems.Count && this.selectedIndex < 0; i++)
+					if (ItemText(this.ValueList.ValueListItems[i]) == value)
+						this.selectedIndex = i;
+				System.Windows.Forms.ToolStripComboBox shown = this.ShownItem as System.Windows.Forms.ToolStripComboBox;
+				if (shown != null && shown.SelectedIndex != this.selectedIndex && this.selectedIndex < shown.Items.Count)
+					shown.SelectedIndex = this.selectedIndex;
+				if (shown != null && shown.DropDownStyle == System.Windows.Forms.ComboBoxStyle.DropDown)
+					shown.Text = value;
 				if (this.ToolbarsManager != null)
 					this.ToolbarsManager.RaiseToolValueChanged(this);
 			}
+		}
+
+		/// <summary>An item's display text, else its data value as text.</summary>
+		private static string ItemText(ValueListItem item)
+		{
+			return item.DisplayText ?? (item.DataValue == null ? string.Empty : item.DataValue.ToString());
 		}
 
 		/// <summary>The data value of the chosen item, null for none.</summary>

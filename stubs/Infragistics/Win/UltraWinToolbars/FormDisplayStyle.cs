@@ -7,7 +7,8 @@ namespace Infragistics.Win.UltraWinToolbars
         StandardWithRibbon,
         ToolbarsOnly,
         Caption,
-        StandardMdiChildrenNonMaximized,
+        // Standard is 4: 141's VB sample sets 4 where its C# twin names Standard.
+        Standard,
         Aero,
         MenuButtonControlBox,
         RoundedFixedSizeThin,
@@ -22,7 +23,7 @@ namespace Infragistics.Win.UltraWinToolbars
         TitleBarOnly,
         NoBrowserCaptionBar,
         Office2013,
-        Standard,
+        StandardMdiChildrenNonMaximized,
         TitleBarWithToolbar,
         RoundedFixedSizeThinBorderCaption,
         None,

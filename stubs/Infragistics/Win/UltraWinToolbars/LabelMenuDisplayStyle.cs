@@ -5,7 +5,8 @@ namespace Infragistics.Win.UltraWinToolbars
 	{
 		Default,
 		Normal,
-		Header,
+		// 270's VB sample sets 2 where its C# twin 351 names Headers.
 		Headers,
+		Header,
 	}
 }

@@ -4,8 +4,9 @@ namespace Infragistics.Win.UltraWinToolbars
 	public enum NavigationButtonStyle
 	{
 		Default,
-		Standard,
-		Hidden,
+		// 270's VB sample sets 1 where its C# twin 351 names List.
 		List,
+		Hidden,
+		Standard,
 	}
 }

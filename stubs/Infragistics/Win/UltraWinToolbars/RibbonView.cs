@@ -440,7 +440,7 @@ namespace Infragistics.Win.UltraWinToolbars
 		private Color look = Color.Empty;
 
 		/// <summary>The ribbon's colour for the manager's style and the Office colour scheme that style follows: the Office 2007 (also the
-		/// default ribbon's) and 2010 schemes' blue, silver or black, Office 2013's white; other styles keep the colour of the area the ribbon is in.</summary>
+		/// default ribbon's) and 2010 schemes' blue, silver or black, Office 2013's white; each other style its own face colour (StyleLook).</summary>
 		private Color LookColor()
 		{
 			switch (this.manager.Style)
@@ -463,7 +463,7 @@ namespace Infragistics.Win.UltraWinToolbars
 				case ToolbarStyle.Office2013:
 					return Color.White;
 				default:
-					return Color.Empty;
+					return StyleLook.Face(this.manager.Style);
 			}
 		}
 

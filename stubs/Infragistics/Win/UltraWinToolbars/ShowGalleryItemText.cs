@@ -6,8 +6,9 @@ namespace Infragistics.Win.UltraWinToolbars
 		Default,
 		Never,
 		InPreview,
-		InDropDown,
-		Always,
+		// 270's VB sample sets 3 where its C# twin 351 names Both.
 		Both,
+		Always,
+		InDropDown,
 	}
 }

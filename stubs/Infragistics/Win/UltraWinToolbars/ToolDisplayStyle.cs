@@ -4,9 +4,10 @@ namespace Infragistics.Win.UltraWinToolbars
 	public enum ToolDisplayStyle
 	{
 		Default,
-		ImageAndText,
+		ImageOnlyOnToolbars,
 		TextOnlyAlways,
 		TextOnlyInMenus,
-		ImageOnlyOnToolbars,
+		// 270's VB sample sets 4 where its C# twin 351 names ImageAndText.
+		ImageAndText,
 	}
 }

@@ -59,12 +59,18 @@ namespace Infragistics.Win.UltraWinToolbars
 			if (tool is ComboBoxTool)
 			{
 				ComboBoxTool comboTool = (ComboBoxTool)tool;
-				ToolStripComboBox combo = new ToolStripComboBox { DropDownStyle = ComboBoxStyle.DropDownList, AutoSize = false, Width = width };
+				// A DropDown (or Default) tool shows its text in an edit portion, where typed text and Enter set it.
+				bool editable = comboTool.DropDownStyle != Infragistics.Win.DropDownStyle.DropDownList;
+				ToolStripComboBox combo = new ToolStripComboBox { DropDownStyle = editable ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList, AutoSize = false, Width = width };
 				foreach (ValueListItem valueItem in comboTool.ValueList.ValueListItems)
 					combo.Items.Add(valueItem.DisplayText ?? (valueItem.DataValue == null ? string.Empty : valueItem.DataValue.ToString()));
 				if (comboTool.SelectedIndex < combo.Items.Count)
 					combo.SelectedIndex = comboTool.SelectedIndex;
+				if (editable)
+					combo.Text = comboTool.Text;
 				combo.SelectedIndexChanged += (sender, e) => comboTool.SelectedIndex = combo.SelectedIndex;
+				if (editable)
+					combo.KeyDown += (sender, e) => { if (e.KeyCode == Keys.Enter) comboTool.Text = combo.Text; };
 				item = combo;
 			}
 			else if (tool is FontListTool)
@@ -91,6 +97,8 @@ namespace Infragistics.Win.UltraWinToolbars
 			else if (tool is PopupMenuTool || tool is ListTool || tool is PopupGalleryTool)
 			{
 				ToolStripDropDownItem dropDown = menuStyle ? (ToolStripDropDownItem)new ToolStripMenuItem(text) : new ToolStripDropDownButton(text);
+				if (tool is PopupGalleryTool)
+					dropDown.DropDown = new GalleryDropDownMenu();
 				dropDown.DropDownItems.Add(new ToolStripSeparator());
 				dropDown.DropDownOpening += (sender, e) => FillDropDown(manager, tool, (ToolStripDropDownMenu)dropDown.DropDown);
 				dropDown.DropDownOpened += (sender, e) => manager.OnAfterToolDropdown(tool);
@@ -324,7 +332,11 @@ namespace Infragistics.Win.UltraWinToolbars
 			};
 			tile.Click += (sender, e) =>
 			{
-				menu.Close();
+				ToolStripItem host = menu.Items.OfType<ToolStripControlHost>().FirstOrDefault(h => h.Control.Contains(tile));
+				if (menu is GalleryDropDownMenu && host != null)
+					((GalleryDropDownMenu)menu).CloseForItemClicked(host);
+				else
+					menu.Close();
 				manager.ClickGalleryItem(gallery, galleryItem);
 			};
 			return tile;

@@ -26,6 +26,8 @@ namespace Infragistics.Win.UltraWinToolbars
 				this.Items.Add(item);
 			}
 			ToolBadges.Attach(this, manager, toolbar.NotificationBadgeSettings);
+			this.paintedStyle = manager.Style;
+			Application.Idle += this.OnIdle;
 		}
 
 		/// <summary>Asks the draw filter for the phase of the element; true when it drew it.</summary>
@@ -36,6 +38,35 @@ namespace Infragistics.Win.UltraWinToolbars
 				return false;
 			UIElementDrawParams drawParams = new UIElementDrawParams { Graphics = graphics, Element = element, ElementDrawingRect = element.Rect, Font = this.Font, DrawPhase = phase };
 			return (filter.GetPhasesToFilter(ref drawParams) & phase) != 0 && filter.DrawElement(phase, ref drawParams);
+		}
+
+		private ToolbarStyle paintedStyle;
+
+		/// <summary>While the application is idle the toolbar takes up a changed style of its manager.</summary>
+		private void OnIdle(object sender, System.EventArgs e)
+		{
+			if (this.manager.Style != this.paintedStyle)
+				this.Invalidate();
+		}
+
+		protected override void Dispose(bool disposing)
+		{
+			if (disposing)
+				Application.Idle -= this.OnIdle;
+			base.Dispose(disposing);
+		}
+
+		/// <summary>A toolbar style other than Default gives the toolbar its face colour and an edge line below (StyleLook).</summary>
+		protected override void OnPaintBackground(PaintEventArgs e)
+		{
+			base.OnPaintBackground(e);
+			ToolbarStyle style = this.paintedStyle = this.manager.Style;
+			if (StyleLook.IsDefault(style))
+				return;
+			using (Brush face = new SolidBrush(StyleLook.Face(style)))
+				e.Graphics.FillRectangle(face, this.ClientRectangle);
+			using (Pen edge = new Pen(StyleLook.Edge(style)))
+				e.Graphics.DrawLine(edge, 0, this.Height - 1, this.Width, this.Height - 1);
 		}
 
 		/// <summary>The toolbar's element is drawn after its tools, so a filter can draw over it.</summary>

@@ -279,7 +279,8 @@ namespace Infragistics.Win.UltraWinToolbars
 		// shared settings of the manager's tools of the same keys have them.
 		internal bool FillMenu(ToolStripDropDownMenu menu, string popupMenuKey)
 		{
-			PopupMenuTool popup = this.tools[popupMenuKey] as PopupMenuTool;
+			// A key the manager has no popup menu tool of shows no menu.
+			PopupMenuTool popup = this.tools.Exists(popupMenuKey) ? this.tools[popupMenuKey] as PopupMenuTool : null;
 			if (popup == null)
 				return false;
 

@@ -42,7 +42,18 @@ namespace Infragistics.Win.UltraWinTree
 		public System.ComponentModel.Component EditorComponent { get; set; }
 		public bool Visible { get; set; } = true;
 		public Type DataType { get; set; }
-		public System.Collections.IComparer SortComparer { get; set; }
+		/// <summary>Setting a comparer sorts the column's tree by it at once, unless SortType is None (Default sorts ascending).</summary>
+		public System.Collections.IComparer SortComparer
+		{
+			get { return this.sortComparer; }
+			set
+			{
+				this.sortComparer = value;
+				if (value != null && this.sortType != SortType.None && this.Control != null)
+					this.Control.Nodes.SortByColumn(this, this.sortType == SortType.Descending);
+			}
+		}
+		private System.Collections.IComparer sortComparer;
 
 		private SortType sortType;
 

@@ -36,9 +36,12 @@ namespace Infragistics.Win.SupportDialogs.RibbonCustomizationProvider
 		private readonly RibbonCustomizationControl ribbonControl;
 		private readonly QATCustomizationControl qatControl;
 
-		/// <summary>Hands the provider's settings to the dialog's controls: what they may change of the stock items, whether they offer the application menu's commands.</summary>
-		internal void Configure(StockItemModificationOption options, bool showApplicationMenuCommands)
+		/// <summary>Hands the provider's settings to the dialog's controls: what they may change of the stock items, whether they offer the application menu's commands;
+		/// the page of a part that may not be customized is left out.</summary>
+		internal void Configure(StockItemModificationOption options, bool showApplicationMenuCommands, bool allowRibbon, bool allowQat)
 		{
+			this.TabControl.Tabs["customizeRibbon"].Visible = allowRibbon;
+			this.TabControl.Tabs["quickAccessToolbar"].Visible = allowQat;
 			foreach (ToolsCustomizationControl control in new ToolsCustomizationControl[] { this.ribbonControl, this.qatControl })
 			{
 				control.StockItemModificationOptions = options;

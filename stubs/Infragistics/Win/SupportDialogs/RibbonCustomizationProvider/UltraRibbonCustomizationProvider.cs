@@ -44,7 +44,7 @@ namespace Infragistics.Win.SupportDialogs.RibbonCustomizationProvider
 				return DialogResult.Cancel;
 			using (RibbonCustomizationDialog dialog = new RibbonCustomizationDialog(manager, customizationType))
 			{
-				dialog.Configure(this.StockItemModificationOptions, this.ShowApplicationMenuCommands);
+				dialog.Configure(this.StockItemModificationOptions, this.ShowApplicationMenuCommands, this.AllowRibbonCustomizationResolved, this.AllowQATCustomizationResolved);
 				this.OnBeforeCustomizationDialogDisplayed(new BeforeCustomizationDialogDisplayedEventArgs(dialog));
 				Form owner = manager != null ? manager.DockWithinContainer as Form : null;
 				return owner != null ? dialog.ShowDialog(owner) : dialog.ShowDialog();

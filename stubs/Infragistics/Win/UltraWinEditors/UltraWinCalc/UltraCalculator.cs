@@ -30,6 +30,9 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 			this.Text = "0";
 		}
 
+		/// <summary>What the display shows for a division by zero.</summary>
+		private const string DivideByZeroText = "Cannot divide by zero";
+
 		/// <summary>Raised after a calculator button was pressed.</summary>
 		public event System.EventHandler<CalculatorButtonEventArgs> AfterButtonClicked;
 
@@ -72,12 +75,20 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 					this.operation = null;
 					this.startNumber = true;
 				}
+				else if (this.kept.HasValue && this.operation == "/" && !this.startNumber && shown == 0)
+				{
+					// Division by zero shows an error in the display and ends the calculation (the next key starts afresh).
+					this.Text = DivideByZeroText;
+					this.kept = null;
+					this.operation = null;
+					this.startNumber = true;
+				}
 				else
 				{
 					if (this.kept.HasValue && this.operation != null && !this.startNumber)
 					{
 						decimal result = this.operation == "+" ? this.kept.Value + shown : this.operation == "-" ? this.kept.Value - shown
-							: this.operation == "*" ? this.kept.Value * shown : shown == 0 ? 0 : this.kept.Value / shown;
+							: this.operation == "*" ? this.kept.Value * shown : this.kept.Value / shown;
 						this.Text = result.ToString();
 						shown = result;
 					}
