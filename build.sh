@@ -24,7 +24,7 @@ for ((c = 0; c < chunks; c++)); do
   part=("${assemblies[@]:c*per:per}")
   [ ${#part[@]} -gt 0 ] || continue
   for try in 1 2; do
-    timeout -k 30 1200 xvfb-run -a -s "-screen 0 1280x1024x24 -maxclients 1024" mono "$runner" "${part[@]}" -noshadow -parallel none -xml tests/bin/results-$c.xml || true
+    timeout -k 30 900 xvfb-run -a -s "-screen 0 1280x1024x24 -maxclients 1024" mono "$runner" "${part[@]}" -noshadow -parallel none -xml tests/bin/results-$c.xml || true
     [ -s tests/bin/results-$c.xml ] && break
     echo "== runner call $((c + 1)) of $chunks ended without results (try $try)"
   done

@@ -154,14 +154,18 @@ namespace DataBinding.Tests
         }
 
         [Fact]
-        public void ActivatingALateAppointmentRow_ScrollsTheDayViewToItsTime()
+        public void ActivatingAnAppointmentRowOutOfView_ScrollsTheDayViewToItsTime()
         {
-            UltraGridRow row = this.Appointments.Rows.Cast<UltraGridRow>().First(r => r.Cells["Recurrence"].Value == DBNull.Value && ((DateTime)r.Cells["StartDateTime"].Value).Hour >= 22);
+            UltraDayView dayView = this.Field<UltraDayView>("ultraDayView1");
+            // The view opens at 07:00 until it is scrolled.
+            TimeSpan before = dayView.FirstVisibleTimeSlot != null ? dayView.FirstVisibleTimeSlot.StartTime.TimeOfDay : TimeSpan.FromHours(7);
+            Func<UltraGridRow, TimeSpan> time = r => ((DateTime)r.Cells["StartDateTime"].Value).TimeOfDay;
+            // The data's times follow the clock: take the appointment farthest in the day from the view's first slot.
+            UltraGridRow row = this.Appointments.Rows.Cast<UltraGridRow>().Where(r => r.Cells["Recurrence"].Value == DBNull.Value).OrderByDescending(r => (time(r) - before).Duration()).First();
             this.Appointments.ActiveRow = row;
 
-            DateTime start = (DateTime)row.Cells["StartDateTime"].Value;
-            TimeSpan top = this.Field<UltraDayView>("ultraDayView1").FirstVisibleTimeSlot.StartTime.TimeOfDay;
-            Assert.InRange(top, TimeSpan.FromHours(7.5), start.TimeOfDay);
+            TimeSpan top = dayView.FirstVisibleTimeSlot.StartTime.TimeOfDay;
+            Assert.InRange(time(row) - top, TimeSpan.Zero, (time(row) - before).Duration() - TimeSpan.FromMinutes(1));
         }
 
         [Fact]

@@ -25,12 +25,17 @@ Public Class DataBindingTests
     End Sub
 
     <Fact>
-    Public Sub ActivatingALateAppointmentRow_ScrollsTheDayViewToItsTime()
+    Public Sub ActivatingAnAppointmentRowOutOfView_ScrollsTheDayViewToItsTime()
         Run(Sub(form, appointments, owners, calendar)
-                Dim row = appointments.Rows.Cast(Of UltraGridRow)().First(Function(r) r.Cells("Recurrence").Value Is DBNull.Value AndAlso CDate(r.Cells("StartDateTime").Value).Hour >= 22)
+                Dim dayView = Field(Of UltraDayView)(form, "ultraDayView1")
+                ' The view opens at 07:00 until it is scrolled.
+                Dim before = If(dayView.FirstVisibleTimeSlot IsNot Nothing, dayView.FirstVisibleTimeSlot.StartTime.TimeOfDay, TimeSpan.FromHours(7))
+                Dim time = Function(r As UltraGridRow) CDate(r.Cells("StartDateTime").Value).TimeOfDay
+                ' The data's times follow the clock: take the appointment farthest in the day from the view's first slot.
+                Dim row = appointments.Rows.Cast(Of UltraGridRow)().Where(Function(r) r.Cells("Recurrence").Value Is DBNull.Value).OrderByDescending(Function(r) (time(r) - before).Duration()).First()
                 appointments.ActiveRow = row
-                Dim start = CDate(row.Cells("StartDateTime").Value)
-                Assert.InRange(Field(Of UltraDayView)(form, "ultraDayView1").FirstVisibleTimeSlot.StartTime.TimeOfDay, TimeSpan.FromHours(7.5), start.TimeOfDay)
+                Dim top = dayView.FirstVisibleTimeSlot.StartTime.TimeOfDay
+                Assert.InRange(time(row) - top, TimeSpan.Zero, (time(row) - before).Duration() - TimeSpan.FromMinutes(1))
             End Sub)
     End Sub
 

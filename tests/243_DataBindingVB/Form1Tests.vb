@@ -26,16 +26,20 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub ActivatingALateAppointmentRow_ScrollsTheDayViewToItsTime()
+    Public Sub ActivatingAnAppointmentRowOutOfView_ScrollsTheDayViewToItsTime()
         Dim form As New Form1()
         Try
             form.Show()
             Application.DoEvents()
-            Dim row = form.AppointmentGrid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().First(Function(r) r.Cells("Recurrence").Value Is DBNull.Value AndAlso CDate(r.Cells("StartDateTime").Value).Hour >= 22)
+            ' The view opens at 07:00 until it is scrolled.
+            Dim before = If(form.ultraDayView1.FirstVisibleTimeSlot IsNot Nothing, form.ultraDayView1.FirstVisibleTimeSlot.StartTime.TimeOfDay, TimeSpan.FromHours(7))
+            Dim time = Function(r As Infragistics.Win.UltraWinGrid.UltraGridRow) CDate(r.Cells("StartDateTime").Value).TimeOfDay
+            ' The data's times follow the clock: take the appointment farthest in the day from the view's first slot.
+            Dim row = form.AppointmentGrid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Where(Function(r) r.Cells("Recurrence").Value Is DBNull.Value).OrderByDescending(Function(r) (time(r) - before).Duration()).First()
             form.AppointmentGrid.ActiveRow = row
 
-            Dim start = CDate(row.Cells("StartDateTime").Value)
-            Assert.InRange(form.ultraDayView1.FirstVisibleTimeSlot.StartTime.TimeOfDay, TimeSpan.FromHours(7.5), start.TimeOfDay)
+            Dim top = form.ultraDayView1.FirstVisibleTimeSlot.StartTime.TimeOfDay
+            Assert.InRange(time(row) - top, TimeSpan.Zero, (time(row) - before).Duration() - TimeSpan.FromMinutes(1))
         Finally
             form.Close()
         End Try
