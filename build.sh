@@ -19,7 +19,7 @@ rm -f tests/bin/results-*.xml
 # The assemblies run in a few runner calls, each with its own time limit. Mono can deadlock or crash
 # while a runner unloads an assembly (a runtime fault, not a test's): a call that ends without writing
 # its results is run once more; a call that wrote them (failed tests included) is never run again.
-chunks=6 per=$(( (${#assemblies[@]} + 5) / 6 ))
+chunks=6 per=$(( (${#assemblies[@]} + chunks - 1) / chunks ))
 for ((c = 0; c < chunks; c++)); do
   part=("${assemblies[@]:c*per:per}")
   [ ${#part[@]} -gt 0 ] || continue

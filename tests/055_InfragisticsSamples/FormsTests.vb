@@ -34,15 +34,21 @@ Public Class FormsTests
         End Try
     End Sub
 
+    ' Shows the main form and an RTF document in it.
+    Private Shared Function OpenRtfDocument(main As MainForm) As Form
+        main.Show()
+        Dim doc As Form = CType(Activator.CreateInstance(PartType("RTFDocumentForm")), Form)
+        doc.MdiParent = main
+        doc.Show()
+        Application.DoEvents()
+        Return doc
+    End Function
+
     <Fact>
     Public Sub RtfDocument_SelectingText_ShowsItsFontAndSizeAndBoldInTheTools()
         Dim main As New MainForm()
         Try
-            main.Show()
-            Dim doc As Form = CType(Activator.CreateInstance(PartType("RTFDocumentForm")), Form)
-            doc.MdiParent = main
-            doc.Show()
-            Application.DoEvents()
+            Dim doc As Form = OpenRtfDocument(main)
             Dim box As RichTextBox = Field(Of RichTextBox)(doc, "richTextBox1")
             box.Text = "plain bold"
             box.Select(6, 4)
@@ -66,11 +72,7 @@ Public Class FormsTests
     Public Sub RtfDocument_RightClickingTheText_LeavesTheDocumentOpen()
         Dim main As New MainForm()
         Try
-            main.Show()
-            Dim doc As Form = CType(Activator.CreateInstance(PartType("RTFDocumentForm")), Form)
-            doc.MdiParent = main
-            doc.Show()
-            Application.DoEvents()
+            Dim doc As Form = OpenRtfDocument(main)
             Dim box As RichTextBox = Field(Of RichTextBox)(doc, "richTextBox1")
             box.Text = "Helo wrld"
             ' The form names a spelling menu its toolbars don't have: no menu shows, and the document stays.

@@ -23,6 +23,11 @@ Public Class TaskPaneTests
 
     ''' <summary>Clicks the item as the bar's ItemClick hands it to the pane, closing any file dialog it opens (as a cancel).</summary>
     Private Shared Function Click(pane As igTaskPane, item As UltraExplorerBarItem) As String
+        Return TitleOfDialogShownBy(Sub() GetType(igTaskPane).GetMethod("explorerBar_ItemClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(pane, New Object() {pane.explorerBar, New ItemEventArgs(item)}))
+    End Function
+
+    ''' <summary>Runs the action, closing any modal dialog it opens (as a cancel); gives that dialog's title.</summary>
+    Private Shared Function TitleOfDialogShownBy(action As Action) As String
         Dim dialogTitle As String = Nothing
         Dim closer As New Timer() With {.Interval = 300}
         AddHandler closer.Tick, Sub()
@@ -35,7 +40,7 @@ Public Class TaskPaneTests
                                 End Sub
         closer.Start()
         Try
-            GetType(igTaskPane).GetMethod("explorerBar_ItemClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(pane, New Object() {pane.explorerBar, New ItemEventArgs(item)})
+            action()
         Finally
             closer.Stop()
         End Try
@@ -90,21 +95,8 @@ Public Class TaskPaneTests
                 For i = 1 To 10
                     raise("OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 20, 100, -120))
                 Next
-                Dim dialogTitle As String = Nothing
-                Dim closer As New Timer() With {.Interval = 300}
-                AddHandler closer.Tick, Sub()
-                                            For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                                If open.Modal Then
-                                                    dialogTitle = open.Text
-                                                    open.Close()
-                                                End If
-                                            Next
-                                        End Sub
-                closer.Start()
                 ' The last link now lies at the bottom of the bar.
-                raise("OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 20, bar.ClientSize.Height - 12, 0))
-                closer.Stop()
-                Assert.Equal("Open a Video File", dialogTitle)
+                Assert.Equal("Open a Video File", TitleOfDialogShownBy(Sub() raise("OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 20, bar.ClientSize.Height - 12, 0))))
             End Sub)
     End Sub
 

@@ -136,7 +136,7 @@ namespace Infragistics.Win
 				return true;
 			System.Windows.Forms.ListBox list = new System.Windows.Forms.ListBox { IntegralHeight = false };
 			foreach (ValueListItem item in this.valueListItems)
-				list.Items.Add(item.DisplayText ?? System.Convert.ToString(item.DataValue));
+				list.Items.Add(item.TextResolved);
 			int rows = System.Math.Max(1, System.Math.Min(this.valueListItems.Count, this.MaxDropDownItems > 0 ? this.MaxDropDownItems : 8));
 			list.Size = this.PreferredDropDownSize.IsEmpty ? new System.Drawing.Size(rect.Width, list.ItemHeight * rows + 4) : this.PreferredDropDownSize;
 			if (selectedItemIndex >= 0 && selectedItemIndex < list.Items.Count)

@@ -23,6 +23,12 @@ namespace Infragistics.Win
 
 		public object DataValue { get; set; }
 		public string DisplayText { get; set; }
+
+		/// <summary>The display text, else the data value as text.</summary>
+		internal string TextResolved
+		{
+			get { return this.DisplayText ?? (this.DataValue == null ? string.Empty : this.DataValue.ToString()); }
+		}
 		public string ForceApplyResources { get; set; }
 
 		/// <summary>The item's display text.</summary>

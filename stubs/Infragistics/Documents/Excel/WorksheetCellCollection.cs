@@ -18,6 +18,13 @@ namespace Infragistics.Documents.Excel
 			}
 		}
 
+		/// <summary>The cell of the column, or null where none was made.</summary>
+		internal WorksheetCell GetIfCreated(int index)
+		{
+			WorksheetCell cell;
+			return this.cells.TryGetValue(index, out cell) ? cell : null;
+		}
+
 		/// <summary>The row the cells belong to.</summary>
 		internal WorksheetRow Row { get; set; }
 

@@ -265,10 +265,7 @@ namespace Infragistics.Win.UltraWinCalcManager
 			expression = ResolveColumnReferences(expression, band, rows, -1, ref resolved);
 			if (!resolved)
 				return null;
-			expression = Prepare(expression);
-			if (expression == null)
-				return null;
-			return EvaluateWithError(expression);
+			return EvaluateWithError(Prepare(expression));
 		}
 
 		/// <summary>The expression's value by ClosedXML: a number, text or boolean, an error value for an error (#VALUE! where it cannot be read), or null for a blank.</summary>

@@ -196,11 +196,6 @@ namespace Infragistics.Win.UltraWinEditors
             }
         }
 
-        private static string ItemText(ValueListItem item)
-        {
-            return item.DisplayText ?? (item.DataValue != null ? item.DataValue.ToString() : string.Empty);
-        }
-
         /// <summary>The item's font: the control's, with the Appearance's and then the item appearance's font data applied (null: the control's own).</summary>
         private Font CreateItemFont(ValueListItem item)
         {
@@ -237,7 +232,7 @@ namespace Infragistics.Win.UltraWinEditors
                 Font itemFont = this.CreateItemFont(item);
                 Font font = itemFont ?? this.Font;
                 Image image = item.Appearance.Image as Image;
-                Size text = TextRenderer.MeasureText(ItemText(item), font, Size.Empty, TextFormatFlags.SingleLine | TextFormatFlags.NoPrefix | TextFormatFlags.NoPadding);
+                Size text = TextRenderer.MeasureText(item.TextResolved, font, Size.Empty, TextFormatFlags.SingleLine | TextFormatFlags.NoPrefix | TextFormatFlags.NoPadding);
                 sizes[i] = new Size(1 + this.GlyphSize + 4 + this.TextIndentation + (image == null ? 0 : image.Width + 2) + text.Width + 2,
                     System.Math.Max(System.Math.Max(font.Height, this.GlyphSize), image == null ? 0 : image.Height));
                 if (itemFont != null)
@@ -328,10 +323,10 @@ namespace Infragistics.Win.UltraWinEditors
                 {
                     TextFormatFlags flags = (align == HAlign.Center ? TextFormatFlags.HorizontalCenter : align == HAlign.Right ? TextFormatFlags.Right : TextFormatFlags.Left)
                         | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix | TextFormatFlags.NoPadding;
-                    TextRenderer.DrawText(e.Graphics, ItemText(item), itemFont ?? this.Font, text, fore, flags);
+                    TextRenderer.DrawText(e.Graphics, item.TextResolved, itemFont ?? this.Font, text, fore, flags);
                     if (this.Focused && (isChecked || this.CheckedIndex < 0 && i == 0))
                     {
-                        Size size = TextRenderer.MeasureText(ItemText(item), itemFont ?? this.Font, Size.Empty, flags);
+                        Size size = TextRenderer.MeasureText(item.TextResolved, itemFont ?? this.Font, Size.Empty, flags);
                         int x = align == HAlign.Center ? text.X + (text.Width - size.Width) / 2 : align == HAlign.Right ? text.Right - size.Width : text.X;
                         ControlPaint.DrawFocusRectangle(e.Graphics, new Rectangle(x - 1, line.Y, System.Math.Min(size.Width, text.Width) + 2, line.Height));
                     }

@@ -514,11 +514,11 @@ namespace Infragistics.Win.UltraWinExplorerBar
 					this.SelectedGroup = this.groups[i];
 			}
 			UltraExplorerBarGroup selected = this.SelectedGroup;
-			if (selected == null || selected.HasContainer || e.Button != MouseButtons.Left)
+			if (selected == null || selected.HasContainer || e.Button != MouseButtons.Left || !this.ContentBounds.Contains(e.Location))
 				return;
 			for (int i = 0; i < selected.Items.Count; i++)
 			{
-				if (!this.GetItemBounds(i).Contains(e.Location) || !this.ContentBounds.Contains(e.Location))
+				if (!this.GetItemBounds(i).Contains(e.Location))
 					continue;
 				this.ActiveItem = selected.Items[i];
 				if (this.ItemClick != null)

@@ -65,6 +65,11 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		/// <summary>Before a new binding: drops the columns made for fields; designer columns stay, unbound.</summary>
+		internal void RemoveAll(System.Predicate<UltraGridColumn> match)
+		{
+			this.columns.RemoveAll(match);
+		}
+
 		internal void ClearBound()
 		{
 			this.columns.RemoveAll(c => !c.IsDesignerColumn);

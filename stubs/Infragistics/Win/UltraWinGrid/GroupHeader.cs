@@ -10,6 +10,11 @@ namespace Infragistics.Win.UltraWinGrid
 			this.group = group;
 		}
 
+		internal UltraGridGroup Group
+		{
+			get { return this.group; }
+		}
+
 		public override UltraGridBand Band
 		{
 			get { return this.group.Band; }

@@ -69,13 +69,7 @@ namespace Infragistics.Win.UltraWinGrid
 				UltraGridBand band = this.displayLayout.Bands[0];
 				// A column kept from an earlier binding reads the field of the new list; one bound to a field the new list lacks goes.
 				PropertyDescriptorCollection properties = System.Windows.Forms.ListBindingHelper.GetListItemProperties(this.list);
-				System.Collections.Generic.List<UltraGridColumn> kept = new System.Collections.Generic.List<UltraGridColumn>();
-				foreach (UltraGridColumn column in band.Columns)
-					if (column.Property == null || column.IsDesignerColumn || properties.Find(column.Key, false) != null)
-						kept.Add(column);
-				band.Columns.Clear();
-				foreach (UltraGridColumn column in kept)
-					band.Columns.Add(column);
+				band.Columns.RemoveAll(column => column.Property != null && !column.IsDesignerColumn && properties.Find(column.Key, false) == null);
 				foreach (PropertyDescriptor property in properties)
 					if (band.Columns.Exists(property.Name))
 						band.Columns[property.Name].Property = property;

@@ -21,8 +21,8 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			if (header.Caption != null)
 				return header.Caption;
-			if (header is GroupHeader && header.Band != null)
-				return header.Band.Groups.Where(g => g.Header == header).Select(g => g.Key).FirstOrDefault();
+			if (header is GroupHeader)
+				return ((GroupHeader)header).Group.Key;
 			return header is BandHeader && header.Band != null ? header.Band.Key : null;
 		}
 

@@ -2612,11 +2612,16 @@ namespace Infragistics.Win.UltraWinGrid
 			this.Invalidate();
 		}
 
+		private bool ActiveCellIsCheckBox
+		{
+			get { return this.activeCell != null && this.activeCell.EditorResolved is CheckEditor; }
+		}
+
 		protected override bool IsInputKey(Keys keyData)
 		{
 			Keys key = keyData & Keys.KeyCode;
 			// Tab from a check box cell that Tab made active goes on to the next cell.
-			return key == Keys.Up || key == Keys.Down || key == Keys.Left || key == Keys.Right || (key == Keys.Tab && this.activeCell != null && this.activeCell.EditorResolved is CheckEditor) || base.IsInputKey(keyData);
+			return key == Keys.Up || key == Keys.Down || key == Keys.Left || key == Keys.Right || (key == Keys.Tab && this.ActiveCellIsCheckBox) || base.IsInputKey(keyData);
 		}
 
 		/// <summary>Keys: F2 edits the active cell; up and down move the active row, left and right the active cell.</summary>
@@ -2627,7 +2632,7 @@ namespace Infragistics.Win.UltraWinGrid
 				return;
 			if (e.KeyCode == Keys.F2)
 				this.BeginCellEdit(this.activeCell, null);
-			else if (e.KeyCode == Keys.Tab && this.activeCell != null && this.activeCell.EditorResolved is CheckEditor)
+			else if (e.KeyCode == Keys.Tab && this.ActiveCellIsCheckBox)
 				this.TabToCell(e.Shift);
 			else if (e.KeyCode == Keys.Up || e.KeyCode == Keys.Down)
 				this.MoveActiveRow(e.KeyCode == Keys.Down ? 1 : -1);

@@ -54,14 +54,6 @@ namespace Infragistics.Win.UltraWinSpreadsheet
 			}
 		}
 
-		private static string ColumnName(int column)
-		{
-			string name = string.Empty;
-			for (column++; column > 0; column = (column - 1) / 26)
-				name = (char)('A' + (column - 1) % 26) + name;
-			return name;
-		}
-
 		protected override void OnPaint(PaintEventArgs e)
 		{
 			base.OnPaint(e);
@@ -74,7 +66,7 @@ namespace Infragistics.Win.UltraWinSpreadsheet
 			{
 				Rectangle header = new Rectangle(RowHeaderWidth + c * ColumnWidth, 0, ColumnWidth, HeaderHeight);
 				g.DrawRectangle(SystemPens.ControlDark, header);
-				TextRenderer.DrawText(g, ColumnName(c), this.Font, header, SystemColors.ControlText);
+				TextRenderer.DrawText(g, WorksheetRegion.ColumnName(c), this.Font, header, SystemColors.ControlText);
 			}
 			for (int r = 0; r < rows; r++)
 			{
@@ -87,7 +79,7 @@ namespace Infragistics.Win.UltraWinSpreadsheet
 				{
 					Rectangle cell = new Rectangle(RowHeaderWidth + c * ColumnWidth, y, ColumnWidth, RowHeight);
 					g.DrawRectangle(SystemPens.ControlLight, cell);
-					WorksheetCell worksheetCell = row == null ? null : System.Linq.Enumerable.FirstOrDefault(row.Cells.Entries, entry => entry.Key == c).Value;
+					WorksheetCell worksheetCell = row == null ? null : row.Cells.GetIfCreated(c);
 					if (worksheetCell == null)
 						continue;
 					object value = worksheetCell.Value;

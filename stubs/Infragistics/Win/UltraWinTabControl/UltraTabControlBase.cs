@@ -525,7 +525,7 @@ namespace Infragistics.Win.UltraWinTabControl
 				return items;
 			}
 			int[] widths = visible.ConvertAll(this.GetTabWidth).ToArray();
-			int spacing = this.InterTabSpacing.IsDefault ? 0 : this.InterTabSpacing.Value;
+			int spacing = this.InterTabSpacing.Value;
 			int total = 0;
 			foreach (int width in widths)
 				total += width + spacing;
@@ -559,7 +559,7 @@ namespace Infragistics.Win.UltraWinTabControl
 				if (this.IsMultiRow && i > 0 && (perRow ? i % this.TabsPerRow == 0 : x + width > area))
 				{
 					x = 0;
-					y += HeaderHeight + (this.InterRowSpacing.IsDefault ? 0 : this.InterRowSpacing.Value);
+					y += HeaderHeight + this.InterRowSpacing.Value;
 				}
 				if (!this.IsMultiRow && (x >= area || this.ShowPartialTabs == DefaultableBoolean.False && x > 0 && x + width > area))
 					break;
@@ -764,8 +764,9 @@ namespace Infragistics.Win.UltraWinTabControl
 						this.ShowSelectedPage();
 						this.Invalidate();
 					};
-				if (!color(appearance).IsEmpty)
-					return color(appearance);
+				Color set = color(appearance);
+				if (!set.IsEmpty)
+					return set;
 			}
 			return fallback;
 		}
@@ -1207,14 +1208,7 @@ namespace Infragistics.Win.UltraWinTabControl
 		/// <summary>The tabs that are visible, in order.</summary>
 		public VisibleTabsCollection VisibleTabs
 		{
-			get
-			{
-				List<UltraTab> visible = new List<UltraTab>();
-				foreach (UltraTab tab in this.Tabs)
-					if (tab.Visible)
-						visible.Add(tab);
-				return new VisibleTabsCollection(visible);
-			}
+			get { return new VisibleTabsCollection(this.GetVisibleTabs()); }
 		}
 
 		/// <summary>The rectangle set, else a 22 pixel strip along the top of the client area.</summary>

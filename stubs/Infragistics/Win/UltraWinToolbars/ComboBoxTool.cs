@@ -46,7 +46,7 @@ namespace Infragistics.Win.UltraWinToolbars
 				if (this.text != null)
 					return this.text;
 				return this.ValueList != null && this.selectedIndex >= 0 && this.selectedIndex < this.ValueList.ValueListItems.Count
-					? ItemText(this.ValueList.ValueListItems[this.selectedIndex]) : string.Empty;
+					? this.ValueList.ValueListItems[this.selectedIndex].TextResolved : string.Empty;
 			}
 			set
 			{
@@ -56,7 +56,7 @@ namespace Infragistics.Win.UltraWinToolbars
 				// The chosen item is the one of that text (none where no item has it); the shown combo shows the text.
 				this.selectedIndex = -1;
 				for (int i = 0; i < this.ValueList.ValueListItems.Count && this.selectedIndex < 0; i++)
-					if (ItemText(this.ValueList.ValueListItems[i]) == value)
+					if (this.ValueList.ValueListItems[i].TextResolved == value)
 						this.selectedIndex = i;
 				System.Windows.Forms.ToolStripComboBox shown = this.ShownItem as System.Windows.Forms.ToolStripComboBox;
 				if (shown != null && shown.SelectedIndex != this.selectedIndex && this.selectedIndex < shown.Items.Count)
@@ -69,11 +69,6 @@ namespace Infragistics.Win.UltraWinToolbars
 		}
 
 		/// <summary>An item's display text, else its data value as text.</summary>
-		private static string ItemText(ValueListItem item)
-		{
-			return item.DisplayText ?? (item.DataValue == null ? string.Empty : item.DataValue.ToString());
-		}
-
 		/// <summary>The data value of the chosen item, null for none.</summary>
 		public object Value
 		{

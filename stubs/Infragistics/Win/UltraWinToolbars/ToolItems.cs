@@ -63,7 +63,7 @@ namespace Infragistics.Win.UltraWinToolbars
 				bool editable = comboTool.DropDownStyle != Infragistics.Win.DropDownStyle.DropDownList;
 				ToolStripComboBox combo = new ToolStripComboBox { DropDownStyle = editable ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList, AutoSize = false, Width = width };
 				foreach (ValueListItem valueItem in comboTool.ValueList.ValueListItems)
-					combo.Items.Add(valueItem.DisplayText ?? (valueItem.DataValue == null ? string.Empty : valueItem.DataValue.ToString()));
+					combo.Items.Add(valueItem.TextResolved);
 				if (comboTool.SelectedIndex < combo.Items.Count)
 					combo.SelectedIndex = comboTool.SelectedIndex;
 				if (editable)
