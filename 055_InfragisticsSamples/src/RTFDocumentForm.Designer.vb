@@ -99,6 +99,16 @@ Partial Class RTFDocumentForm
         Dim Appearance12 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
         Dim ButtonTool36 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Spelling")
         Dim Appearance13 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim PopupMenuTool7 As Infragistics.Win.UltraWinToolbars.PopupMenuTool = New Infragistics.Win.UltraWinToolbars.PopupMenuTool("SpellCheckingContextMenu")
+        Dim ListTool1 As Infragistics.Win.UltraWinToolbars.ListTool = New Infragistics.Win.UltraWinToolbars.ListTool("Suggestions")
+        Dim ButtonTool37 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("AddToDictionary")
+        Dim ButtonTool38 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("IgnoreAll")
+        Dim ButtonTool39 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Cut")
+        Dim ButtonTool40 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Copy")
+        Dim ButtonTool41 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Paste")
+        Dim ButtonTool42 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("AddToDictionary")
+        Dim ButtonTool43 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("IgnoreAll")
+        Dim ListTool2 As Infragistics.Win.UltraWinToolbars.ListTool = New Infragistics.Win.UltraWinToolbars.ListTool("Suggestions")
         Me.richTextBox1 = New System.Windows.Forms.RichTextBox()
         Me.ultraToolbarsManager1 = New Infragistics.Win.UltraWinToolbars.UltraToolbarsManager(Me.components)
         Me._RTFDocumentForm_Toolbars_Dock_Area_Top = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
@@ -237,7 +247,19 @@ Partial Class RTFDocumentForm
         ButtonTool36.SharedPropsInternal.AppearancesSmall.Appearance = Appearance13
         resources.ApplyResources(ButtonTool36.SharedPropsInternal, "buttonTool18.SharedPropsInternal")
         ButtonTool36.ForceApplyResources = "SharedPropsInternal"
-        Me.ultraToolbarsManager1.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {PopupMenuTool5, PopupMenuTool6, ButtonTool6, ButtonTool11, ButtonTool13, ButtonTool14, ButtonTool15, FontListTool3, ComboBoxTool3, StateButtonTool13, StateButtonTool14, StateButtonTool15, StateButtonTool16, StateButtonTool17, StateButtonTool18, PopupColorPickerTool3, ButtonTool24, ButtonTool36})
+        resources.ApplyResources(PopupMenuTool7.SharedPropsInternal, "popupMenuTool7.SharedPropsInternal")
+        ButtonTool37.InstanceProps.IsFirstInGroup = True
+        ButtonTool39.InstanceProps.IsFirstInGroup = True
+        PopupMenuTool7.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ListTool1, ButtonTool37, ButtonTool38, ButtonTool39, ButtonTool40, ButtonTool41})
+        PopupMenuTool7.ForceApplyResources = "SharedPropsInternal"
+        resources.ApplyResources(ButtonTool42.SharedPropsInternal, "buttonTool25.SharedPropsInternal")
+        ButtonTool42.ForceApplyResources = "SharedPropsInternal"
+        resources.ApplyResources(ButtonTool43.SharedPropsInternal, "buttonTool26.SharedPropsInternal")
+        ButtonTool43.ForceApplyResources = "SharedPropsInternal"
+        ListTool2.DisplayCheckmark = False
+        resources.ApplyResources(ListTool2.SharedPropsInternal, "listTool2.SharedPropsInternal")
+        ListTool2.ForceApplyResources = "SharedPropsInternal"
+        Me.ultraToolbarsManager1.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {PopupMenuTool5, PopupMenuTool6, ButtonTool6, ButtonTool11, ButtonTool13, ButtonTool14, ButtonTool15, FontListTool3, ComboBoxTool3, StateButtonTool13, StateButtonTool14, StateButtonTool15, StateButtonTool16, StateButtonTool17, StateButtonTool18, PopupColorPickerTool3, ButtonTool24, ButtonTool36, PopupMenuTool7, ButtonTool42, ButtonTool43, ListTool2})
         '
         '_RTFDocumentForm_Toolbars_Dock_Area_Top
         '

@@ -368,7 +368,7 @@ Public Class RTFDocumentForm
             Me.lastClickedSpellingError = Nothing
         End If
     End Sub
-    Private Sub ultraToolbarsManager1_BeforeToolDropdown(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs)
+    Private Sub ultraToolbarsManager1_BeforeToolDropdown(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs) Handles ultraToolbarsManager1.BeforeToolDropdown
         If e.Tool.Key = "SpellCheckingContextMenu" Then
             ' The user wants to pull down the right-click menu that contains
             ' spell checking suggestions.  First, we must clear any previous

@@ -564,6 +564,16 @@ namespace Infragistics.Samples
 			Infragistics.Win.Appearance appearance14 = new Infragistics.Win.Appearance();
 			Infragistics.Win.UltraWinToolbars.ButtonTool buttonTool18a = new Infragistics.Win.UltraWinToolbars.ButtonTool("Spelling");
 			Infragistics.Win.Appearance appearance15 = new Infragistics.Win.Appearance();
+			Infragistics.Win.UltraWinToolbars.PopupMenuTool popupMenuTool7 = new Infragistics.Win.UltraWinToolbars.PopupMenuTool("SpellCheckingContextMenu");
+			Infragistics.Win.UltraWinToolbars.ListTool listTool1 = new Infragistics.Win.UltraWinToolbars.ListTool("Suggestions");
+			Infragistics.Win.UltraWinToolbars.ButtonTool buttonTool20 = new Infragistics.Win.UltraWinToolbars.ButtonTool("AddToDictionary");
+			Infragistics.Win.UltraWinToolbars.ButtonTool buttonTool21 = new Infragistics.Win.UltraWinToolbars.ButtonTool("IgnoreAll");
+			Infragistics.Win.UltraWinToolbars.ButtonTool buttonTool22 = new Infragistics.Win.UltraWinToolbars.ButtonTool("Cut");
+			Infragistics.Win.UltraWinToolbars.ButtonTool buttonTool23 = new Infragistics.Win.UltraWinToolbars.ButtonTool("Copy");
+			Infragistics.Win.UltraWinToolbars.ButtonTool buttonTool24 = new Infragistics.Win.UltraWinToolbars.ButtonTool("Paste");
+			Infragistics.Win.UltraWinToolbars.ButtonTool buttonTool25 = new Infragistics.Win.UltraWinToolbars.ButtonTool("AddToDictionary");
+			Infragistics.Win.UltraWinToolbars.ButtonTool buttonTool26 = new Infragistics.Win.UltraWinToolbars.ButtonTool("IgnoreAll");
+			Infragistics.Win.UltraWinToolbars.ListTool listTool2 = new Infragistics.Win.UltraWinToolbars.ListTool("Suggestions");
 			System.ComponentModel.ComponentResourceManager resources = new System.ComponentModel.ComponentResourceManager(typeof(RTFDocumentForm));
 			this.ultraToolbarsManager1 = new Infragistics.Win.UltraWinToolbars.UltraToolbarsManager(this.components);
 			this.RTFDocumentForm_Fill_Panel = new Infragistics.Win.Misc.UltraPanel();
@@ -737,6 +747,24 @@ namespace Infragistics.Samples
 			buttonTool18a.SharedPropsInternal.AppearancesSmall.Appearance = appearance15;
 			resources.ApplyResources(buttonTool18a.SharedPropsInternal, "buttonTool18.SharedPropsInternal");
 			buttonTool18a.ForceApplyResources = "SharedPropsInternal";
+			resources.ApplyResources(popupMenuTool7.SharedPropsInternal, "popupMenuTool7.SharedPropsInternal");
+			buttonTool20.InstanceProps.IsFirstInGroup = true;
+			buttonTool22.InstanceProps.IsFirstInGroup = true;
+			popupMenuTool7.Tools.AddRange(new Infragistics.Win.UltraWinToolbars.ToolBase[] {
+            listTool1,
+            buttonTool20,
+            buttonTool21,
+            buttonTool22,
+            buttonTool23,
+            buttonTool24});
+			popupMenuTool7.ForceApplyResources = "SharedPropsInternal";
+			resources.ApplyResources(buttonTool25.SharedPropsInternal, "buttonTool25.SharedPropsInternal");
+			buttonTool25.ForceApplyResources = "SharedPropsInternal";
+			resources.ApplyResources(buttonTool26.SharedPropsInternal, "buttonTool26.SharedPropsInternal");
+			buttonTool26.ForceApplyResources = "SharedPropsInternal";
+			listTool2.DisplayCheckmark = false;
+			resources.ApplyResources(listTool2.SharedPropsInternal, "listTool2.SharedPropsInternal");
+			listTool2.ForceApplyResources = "SharedPropsInternal";
 			this.ultraToolbarsManager1.Tools.AddRange(new Infragistics.Win.UltraWinToolbars.ToolBase[] {
             popupMenuTool1,
             popupMenuTool2,
@@ -755,7 +783,11 @@ namespace Infragistics.Samples
             stateButtonTool11a,
             popupColorPickerTool,
             buttonTool12a,
-            buttonTool18a});
+            buttonTool18a,
+            popupMenuTool7,
+            buttonTool25,
+            buttonTool26,
+            listTool2});
 			this.ultraToolbarsManager1.AfterToolCloseup += new Infragistics.Win.UltraWinToolbars.ToolDropdownEventHandler(this.ultraToolbarsManager1_AfterToolCloseup);
 			this.ultraToolbarsManager1.BeforeToolDropdown += new Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventHandler(this.ultraToolbarsManager1_BeforeToolDropdown);
 			this.ultraToolbarsManager1.ToolClick += new Infragistics.Win.UltraWinToolbars.ToolClickEventHandler(this.ultraToolbarsManager1_ToolClick);
@@ -829,6 +861,7 @@ namespace Infragistics.Samples
 			this.Controls.Add(this._RTFDocumentForm_Toolbars_Dock_Area_Bottom);
 			this.Controls.Add(this._RTFDocumentForm_Toolbars_Dock_Area_Top);
 			this.Name = "RTFDocumentForm";
+			this.Load += new System.EventHandler(this.frmRTFDocument_Load);
 			((System.ComponentModel.ISupportInitialize)(this.ultraToolbarsManager1)).EndInit();
 			this.RTFDocumentForm_Fill_Panel.ClientArea.ResumeLayout(false);
 			this.RTFDocumentForm_Fill_Panel.ResumeLayout(false);

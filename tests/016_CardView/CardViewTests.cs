@@ -167,6 +167,21 @@ namespace CardView.Tests
         }
 
         [Fact]
+        public void BordersStyle2_ShowsTheBandHeaderAboveTheCards()
+        {
+            this.Find<UltraComboEditor>("cmbCardStyle").SelectedIndex = 11;
+            Assert.True(this.Grid.DisplayLayout.Bands[0].HeaderVisible);
+            // The header takes the grid's top line, in the header colour; the cards start below it.
+            Rectangle card = this.Grid.Rows[0].GetUIElement().Rect;
+            Assert.True(card.Top >= this.Grid.Font.Height);
+            using (Bitmap shown = new Bitmap(this.Grid.Width, this.Grid.Height))
+            {
+                this.Grid.DrawToBitmap(shown, new Rectangle(Point.Empty, this.Grid.Size));
+                Assert.Equal(SystemColors.Control.ToArgb(), shown.GetPixel(card.Left + 20, 5).ToArgb());
+            }
+        }
+
+        [Fact]
         public void StyleLibraryCombo_AppliesTheSampleBrowserLibrary_AndNoneClearsIt()
         {
             UltraComboEditor combo = this.Find<UltraComboEditor>("cmbAppStyleLibrary");

@@ -117,6 +117,31 @@ namespace DisplayDataError.Tests
         }
 
         [Fact]
+        public void ClearingTheProcessorInTheCell_KeepsTheErrorTextTypedInTheDialog()
+        {
+            this.Find<UltraCheckEditor>("chkErrorText").Checked = true;
+            UltraGridCell cell = this.ActivateCell(2, "Processor");
+            EventHandler answer = null;
+            answer = (s, e) =>
+            {
+                ErrorDialogWindow dialog = Application.OpenForms.OfType<ErrorDialogWindow>().FirstOrDefault();
+                if (dialog == null || !dialog.Visible)
+                    return;
+                Application.Idle -= answer;
+                dialog.txtError.Text = "Pick a CPU model";
+                ((Button)dialog.AcceptButton).PerformClick();
+            };
+            Application.Idle += answer;
+
+            this.Grid.PerformAction(UltraGridAction.EnterEditMode);
+            this.Grid.Controls.OfType<TextBox>().Single().Text = string.Empty;
+            this.Grid.PerformAction(UltraGridAction.ExitEditMode);
+
+            Assert.Equal(DBNull.Value, cell.Value);
+            Assert.Equal("Pick a CPU model", cell.Row.DataErrorInfo.GetColumnError("Processor"));
+        }
+
+        [Fact]
         public void ClearingTheProcessor_WithoutCustomErrorText_LeavesNoError()
         {
             this.Find<UltraCheckEditor>("chkErrorText").Checked = false;

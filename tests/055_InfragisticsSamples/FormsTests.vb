@@ -69,17 +69,30 @@ Public Class FormsTests
     End Sub
 
     <Fact>
-    Public Sub RtfDocument_RightClickingTheText_LeavesTheDocumentOpen()
+    Public Sub RtfDocument_RightClickOnAMisspeltWord_OffersSuggestions_IgnoreAllAndAddToDictionary()
         Dim main As New MainForm()
         Try
             Dim doc As Form = OpenRtfDocument(main)
             Dim box As RichTextBox = Field(Of RichTextBox)(doc, "richTextBox1")
-            box.Text = "Helo wrld"
-            ' The form names a spelling menu its toolbars don't have: no menu shows, and the document stays.
-            box.ContextMenuStrip.Show(box, New Point(10, 5))
-            Application.DoEvents()
-            Assert.False(box.ContextMenuStrip.Visible)
-            Assert.True(doc.Visible)
+            box.Text = "Speling wrld zorp"
+            ' A right-click on the character: the mouse-down records the word under it, then the spelling menu drops down there.
+            Dim rightClick = Function(index As Integer) As ToolStripItem()
+                                 box.ContextMenuStrip.Close()
+                                 Dim at As Point = box.GetPositionFromCharIndex(index) + New Size(2, 2)
+                                 Handle(doc, "richTextBox1_MouseDown", box, New MouseEventArgs(MouseButtons.Right, 1, at.X, at.Y, 0))
+                                 box.ContextMenuStrip.Show(box, at)
+                                 Application.DoEvents()
+                                 Assert.True(box.ContextMenuStrip.Visible)
+                                 Return box.ContextMenuStrip.Items.Cast(Of ToolStripItem)().ToArray()
+                             End Function
+            rightClick(1).Single(Function(i) i.Text = "Spelling").PerformClick()
+            Assert.Equal("Spelling wrld zorp", box.Text)
+            rightClick(10).Single(Function(i) i.Text = "Ignore All").PerformClick()
+            rightClick(15).Single(Function(i) i.Text = "Add to Dictionary").PerformClick()
+            ' Neither word is misspelt now: the menu offers no suggestions or dictionary tools for them.
+            Assert.Equal({"Cut", "Copy", "Paste"}, rightClick(10).OfType(Of ToolStripMenuItem)().Select(Function(i) i.Text))
+            Assert.Equal({"Cut", "Copy", "Paste"}, rightClick(15).OfType(Of ToolStripMenuItem)().Select(Function(i) i.Text))
+            box.ContextMenuStrip.Close()
         Finally
             main.Dispose()
         End Try

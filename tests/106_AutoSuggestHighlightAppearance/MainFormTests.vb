@@ -87,6 +87,33 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub PickingASuggestionInALabelCell_AndTabbingOn_ShowsThePickedDay()
+        Run(Sub(form, list)
+                Dim grid = form.UltraGrid1
+                Dim errors As New List(Of String)
+                AddHandler grid.Error, Sub(s, e)
+                                           errors.Add(e.Exception.Message)
+                                           e.Cancel = True
+                                       End Sub
+                grid.Focus()
+                grid.ActiveCell = grid.Rows(3).Cells("Label")
+                grid.PerformAction(UltraGridAction.EnterEditMode)
+                Dim cell = grid.Controls.OfType(Of ComboBox)().Single()
+                cell.Text = String.Empty
+                Dim onKeyPress = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                For Each c As Char In "ur"
+                    onKeyPress.Invoke(cell, New Object() {New KeyPressEventArgs(c)})
+                Next
+                Dim suggestions = form.Controls.OfType(Of ListBox)().Single(Function(l) l.Visible)
+                Dim saturday = suggestions.GetItemRectangle(suggestions.Items.IndexOf("Saturday"))
+                GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(suggestions, New Object() {New MouseEventArgs(MouseButtons.Left, 1, saturday.X + 2, saturday.Y + 2, 0)})
+                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cell, New Object() {New KeyEventArgs(Keys.Tab)})
+                Assert.Empty(errors)
+                Assert.Equal("Saturday", grid.Rows(3).Cells("Label").Text)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TheSelectedSuggestion_ShowsTheChosenBackColourBehindTheTypedText()
         Run(Sub(form, list)
                 form.btn_ForegroundPink.PerformClick()

@@ -14,6 +14,11 @@ Public Class MainFormTests
 
     ''' <summary>Clicks the export button and closes the message box it shows; returns the box's text.</summary>
     Private Shared Function ClickExport(form As Form) As String
+        Return CloseMessageOf(form, Sub() Find(Of UltraButton)(form, "UltraButton_ExportToExcel").PerformClick())
+    End Function
+
+    ''' <summary>Does the action and closes the message box it shows; returns the box's text.</summary>
+    Private Shared Function CloseMessageOf(form As Form, action As Action) As String
         Dim shown As String = Nothing
         Dim closer As New Timer With {.Interval = 50}
         AddHandler closer.Tick, Sub()
@@ -25,7 +30,7 @@ Public Class MainFormTests
                                 End Sub
         closer.Start()
         Try
-            Find(Of UltraButton)(form, "UltraButton_ExportToExcel").PerformClick()
+            action()
         Finally
             closer.Stop()
             closer.Dispose()
@@ -117,6 +122,24 @@ Public Class MainFormTests
             grid.Controls.OfType(Of ComboBox)().Single().Text = "Toshiba"
             grid.PerformAction(UltraGridAction.ExitEditMode)
             Assert.Equal("Toshiba", DirectCast(grid.Rows(2).ListObject, TestDataItem).Computer)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TypingAComputerNotInTheList_IsRefusedWithTheDataErrorMessage()
+        Dim form As New MainForm()
+        Try
+            form.Show()
+            Dim grid = Find(Of UltraGrid)(form, "UltraGrid1")
+            grid.ActiveCell = grid.Rows(1).Cells("Computer")
+            grid.PerformAction(UltraGridAction.EnterEditMode)
+            grid.Controls.OfType(Of ComboBox)().Single().Text = "Acer"
+            Dim message = CloseMessageOf(form, Sub() grid.PerformAction(UltraGridAction.ExitEditMode))
+            Assert.Contains("'Acer'", message)
+            Assert.Equal("SONY", DirectCast(grid.Rows(1).ListObject, TestDataItem).Computer)
+            Assert.Equal("SONY", grid.Rows(1).Cells("Computer").Text)
         Finally
             form.Close()
         End Try

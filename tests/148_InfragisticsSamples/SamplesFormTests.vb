@@ -107,4 +107,27 @@ Public Class SamplesFormTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ColumnsPastTheRightEdge_ScrollIntoViewByTheHorizontalScrollBar()
+        Dim form As New SamplesForm()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = Find(Of UltraGrid)(form, "ultraGrid1")
+            grid.Refresh()
+            ' The grid keeps within its panel, so the bar along its bottom shows there.
+            Assert.True(grid.Right <= grid.Parent.ClientSize.Width AndAlso grid.Bottom <= grid.Parent.ClientSize.Height)
+            Dim bar = grid.Controls.OfType(Of HScrollBar)().Single()
+            Assert.True(bar.Visible)
+            Dim year = grid.DisplayLayout.Bands(0).Columns("Year").Header
+            Assert.True(year.GetUIElement().Rect.Right > grid.ClientSize.Width)
+            bar.Value = bar.Maximum - bar.LargeChange + 1
+            grid.Refresh()
+            Dim shown = year.GetUIElement().Rect
+            Assert.True(shown.Left > 0 AndAlso shown.Right <= grid.ClientSize.Width)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -180,4 +180,15 @@ Public Class FrmRibbonCustomizeTests
         Assert.Equal({"Bold", "Italic", "Underline", "Cut"}, Manager.Ribbon.Tabs("Home").Groups("Font").Tools.Select(Function(t) t.Key).ToArray())
     End Sub
 
+    <Fact>
+    Public Sub RibbonCustomizationOff_TakesCustomizeTheRibbonOffTheQuickAccessToolbarsMenu()
+        Part(Of UltraCheckEditor)("chkAllowRibbonCustomization").Checked = False
+        Dim menu = DirectCast(ShownItems(Part(Of Control)("_frmRibbonCustomize_Toolbars_Dock_Area_Top")).Single(Function(i) i.Text = ChrW(&H25BE)), ToolStripDropDownButton)
+        menu.ShowDropDown()
+        Dim offered = menu.DropDownItems.Cast(Of ToolStripItem)().Select(Function(i) i.Text).ToArray()
+        menu.HideDropDown()
+        Assert.Contains("Customize Quick Access Toolbar...", offered)
+        Assert.DoesNotContain("Customize the Ribbon...", offered)
+    End Sub
+
 End Class

@@ -132,6 +132,21 @@ Public Class MainDialogTests
     End Sub
 
     <Fact>
+    Public Sub EventsPane_ShowsItsDesignedExtent_AndTheNewestEventAfterTabsAreSelected()
+        For Each key In {"Resizing Demo", "Horizontal Groups", "Vertical Groups", "Additional Info", "Home"}
+            Shown(form._Form1_Toolbars_Dock_Area_Top, Manager.Ribbon.Tabs(key).Caption).PerformClick()
+            ' The docked toolbars are shown again once the click is done.
+            Application.DoEvents()
+        Next
+        Dim list = form.lstEvents
+        ' The designer's DockedContentExtent (78) is the height of the pane's content, below its header.
+        Assert.Equal(78, list.Parent.Height)
+        Assert.Equal("AfterRibbonTabSelected Home", LastLogLine())
+        Dim rowsShown = list.ClientSize.Height \ list.ItemHeight
+        Assert.InRange(list.Items.Count - 1, list.TopIndex, list.TopIndex + rowsShown - 1)
+    End Sub
+
+    <Fact>
     Public Sub RibbonRightClickMenu_IsTheLoggedToolbarList_AndMovesTheQuickAccessToolbar()
         Dim tabs = Shown(form._Form1_Toolbars_Dock_Area_Top, Manager.Ribbon.Tabs("Home").Caption).Owner
         tabs.ContextMenuStrip.Show(tabs, New Drawing.Point(5, 5))

@@ -305,6 +305,41 @@ public class DocumentFormTests
 	}
 
 	[Fact]
+	public void RtfRightClickOnAMisspeltWord_OffersSuggestions_AddToDictionaryAndIgnoreAll()
+	{
+		RTFDocumentForm doc = new RTFDocumentForm();
+		try
+		{
+			doc.Show();
+			RichTextBox box = doc.RichTextBox1;
+			box.Text = "Speling wrld zorp";
+			// A right-click on the character: the mouse-down records the word under it, then the spelling menu drops down there.
+			Func<int, ToolStripItem[]> rightClick = index =>
+			{
+				box.ContextMenuStrip.Close();
+				Point at = box.GetPositionFromCharIndex(index) + new Size(2, 2);
+				doc.GetType().GetMethod("richTextBox1_MouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(doc, new object[] { box, new MouseEventArgs(MouseButtons.Right, 1, at.X, at.Y, 0) });
+				box.ContextMenuStrip.Show(box, at);
+				Application.DoEvents();
+				Assert.True(box.ContextMenuStrip.Visible);
+				return box.ContextMenuStrip.Items.Cast<ToolStripItem>().ToArray();
+			};
+			rightClick(1).Single(i => i.Text == "Spelling").PerformClick();
+			Assert.Equal("Spelling wrld zorp", box.Text);
+			rightClick(10).Single(i => i.Text == "Add to Dictionary").PerformClick();
+			rightClick(15).Single(i => i.Text == "Ignore All").PerformClick();
+			// Neither word is misspelt now: the menu offers no suggestions or dictionary tools for them.
+			Assert.Equal(new[] { "Cut", "Copy", "Paste" }, rightClick(10).OfType<ToolStripMenuItem>().Select(i => i.Text));
+			Assert.Equal(new[] { "Cut", "Copy", "Paste" }, rightClick(15).OfType<ToolStripMenuItem>().Select(i => i.Text));
+			box.ContextMenuStrip.Close();
+		}
+		finally
+		{
+			doc.Close();
+		}
+	}
+
+	[Fact]
 	public void WhiteboardClear_BlanksTheCanvas()
 	{
 		WhiteBoardForm board = new WhiteBoardForm();

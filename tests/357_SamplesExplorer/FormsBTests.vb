@@ -1419,6 +1419,56 @@ Public Class FormsBTests
         End Try
     End Sub
 
+    ' Unticking TopFixed in the display area list draws UltraGrid1 again at once, without the mouse passing over it:
+    ' what the screen shows of the grid changes (its top summary line goes).
+    <Fact>
+    Public Sub Summaries52DisplayAreaChangeRedrawsTheGridAtOnce()
+        Dim f As New frmSummaries52()
+        Try
+            f.Show()
+            Application.DoEvents()
+            Dim list As UltraGrid = Grid(f, "ultraGridSummaryDisplayArea")
+            Dim g As UltraGrid = Grid(f)
+            g.Refresh()
+            list.Refresh()
+            Dim topFixed As UltraGridRow = list.Rows.Cast(Of UltraGridRow)().Single(Function(row) SummaryDisplayAreas.TopFixed.Equals(row.Cells("SummaryDisplayArea").Value))
+            Dim r As Rectangle = list.DisplayLayout.UIElement.GetDescendant(GetType(CellUIElement), topFixed.Cells("Description")).Rect
+            Cursor.Position = list.PointToScreen(New Point(r.X + 5, r.Y + r.Height \ 2))
+            Settle()
+            Dim before As Bitmap = ScreenOf(g)
+            GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(list, New Object() {EventArgs.Empty})
+            Assert.Equal(SummaryDisplayAreas.None, g.DisplayLayout.Override.SummaryDisplayArea And SummaryDisplayAreas.TopFixed)
+            Settle()
+            Dim after As Bitmap = ScreenOf(g)
+            Dim changed As Boolean = False
+            For y As Integer = 0 To before.Height - 1
+                For x As Integer = 0 To before.Width - 1
+                    changed = changed OrElse before.GetPixel(x, y) <> after.GetPixel(x, y)
+                Next
+            Next
+            Assert.True(changed)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Lets the forms draw what waits to be drawn.</summary>
+    Private Shared Sub Settle()
+        For i As Integer = 1 To 5
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Next
+    End Sub
+
+    ''' <summary>What the screen shows of the control.</summary>
+    Private Shared Function ScreenOf(ByVal c As Control) As Bitmap
+        Dim shot As New Bitmap(c.Width, c.Height)
+        Using graphics As Graphics = Graphics.FromImage(shot)
+            graphics.CopyFromScreen(c.PointToScreen(Point.Empty), Point.Empty, c.Size)
+        End Using
+        Return shot
+    End Function
+
     <Fact>
     Public Sub TextSearchFindsTheTypedTextThroughTheFindDialog()
         Dim f As New frmTextSearch()

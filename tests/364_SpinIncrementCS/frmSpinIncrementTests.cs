@@ -109,6 +109,45 @@ namespace SpinIncrement_CS.Tests
         }
 
         [Fact]
+        public void MaskedEdit_TypedDatePastItsMaximum_IsHeldThereOnTab()
+        {
+            Run(form =>
+            {
+                UltraMaskedEdit maskedEdit = Field<UltraMaskedEdit>(form, "ultraMaskedEdit1");
+                maskedEdit.Focus();
+                maskedEdit.Text = "09/30/2012";
+                form.SelectNextControl(maskedEdit, true, true, true, true);
+                Application.DoEvents();
+                Assert.False(maskedEdit.ContainsFocus);
+                Assert.Equal(new DateTime(2010, 8, 15), maskedEdit.Value);
+                Assert.Equal(new DateTime(2010, 8, 15).ToString("MM/dd/yyyy hh:mm:ss tt"), maskedEdit.Text);
+            });
+        }
+
+        [Fact]
+        public void DateTimeEditor_TypedMonthPastMaxDate_IsHeldThereWithoutAnException()
+        {
+            Run(form =>
+            {
+                UltraDateTimeEditor dateEditor = Field<UltraDateTimeEditor>(form, "ultraDateTimeEditor1");
+                dateEditor.Value = new DateTime(2010, 6, 1);
+                dateEditor.Focus();
+                Application.DoEvents();
+                // A click on the month (right of the spin buttons on the left) selects it for typing.
+                typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic)
+                    .Invoke(dateEditor, new object[] { new MouseEventArgs(MouseButtons.Left, 1, 24, dateEditor.Height / 2, 0) });
+                MethodInfo keyPress = typeof(Control).GetMethod("OnKeyPress", BindingFlags.Instance | BindingFlags.NonPublic);
+                // September 2010 is past MaxDate (08/15/2010).
+                foreach (char c in "09")
+                    keyPress.Invoke(dateEditor, new object[] { new KeyPressEventArgs(c) });
+                form.SelectNextControl(dateEditor, true, true, true, true);
+                Application.DoEvents();
+                Assert.Equal(new DateTime(2010, 8, 15), dateEditor.Value);
+                Assert.Equal(new DateTime(2010, 8, 15).ToString("MM/dd/yyyy hh:mm:ss tt"), dateEditor.Text);
+            });
+        }
+
+        [Fact]
         public void NumericEditor_SpinsByTheChosenStep_AndWrapsPastItsMaximum()
         {
             Run(form =>

@@ -126,6 +126,20 @@ namespace FilterSamples.Tests
         }
 
         [Fact]
+        public void CreationPage_ShowsItsWholeText_BesideItsTabsOnTheRight()
+        {
+            SelectTab("tabControlMain", "creationFilters");
+            UltraTabControl tabs = Part<UltraTabControl>(form, "tabControlCreation");
+            CheckBox wrap = Part<CheckBox>(form, "checkBoxWrapToolbarButtonsCreationFilter");
+            Assert.True(wrap.Right <= wrap.Parent.ClientSize.Width);
+            Assert.True(Part<Label>(form, "lblCreation").Right <= wrap.Parent.ClientSize.Width);
+            // The tabs run down the right side, their captions turned: below the first one lies the second.
+            int second = TextRenderer.MeasureText(tabs.Tabs[0].Text, tabs.Font).Width + 30;
+            typeof(Control).GetMethod("OnMouseDown", Instance).Invoke(tabs, new object[] { new MouseEventArgs(MouseButtons.Left, 1, tabs.ClientSize.Width - 5, second, 0) });
+            Assert.Equal("creationPopupMenu", tabs.SelectedTab.Key);
+        }
+
+        [Fact]
         public void PopupMenuTab_ListsTheClientAreaOfEachPopupMenu_AndClearListEmptiesIt()
         {
             WaitForCue();

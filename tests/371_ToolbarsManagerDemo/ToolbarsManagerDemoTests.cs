@@ -100,6 +100,23 @@ namespace ToolbarsManagerDemo.Tests
             });
         }
 
+        [Fact]
+        public void LargeImagesOption_ShowsTheToolbarButtonsWithTheirLargeImages()
+        {
+            Run((form, menu, manager) =>
+            {
+                ToolStripItem small = Shown(menu, i => i.Text == Properties.Resources.Bold);
+                Assert.Equal(16, small.Image.Width);
+                int smallHeight = small.Height;
+                Field<UltraOptionSet>(form, "optToolbarImages").CheckedIndex = 1;
+                Application.DoEvents();
+                // The dock area shows its toolbars again: the button has its 32-pixel image and is taller.
+                ToolStripItem large = Shown(menu, i => i.Text == Properties.Resources.Bold);
+                Assert.Equal(32, large.Image.Width);
+                Assert.True(large.Height > smallHeight + 10, large.Height + " vs " + smallHeight);
+            });
+        }
+
         [Theory]
         [InlineData(ToolbarStyle.OfficeXP)]
         [InlineData(ToolbarStyle.VisualStudio2005)]

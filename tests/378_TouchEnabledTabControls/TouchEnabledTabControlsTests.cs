@@ -168,5 +168,18 @@ namespace TouchEnabledTabControls.Tests
             Assert.Equal(TabCloseButtonLocation.Tab, this.Tabs.CloseButtonLocation);
             Assert.Equal(TabCloseButtonLocation.Tab, this.Strip.CloseButtonLocation);
         }
+
+        [Fact]
+        public void TabsCloseButtonLocation_PutsACloseButtonOnTheTabs_ThatClosesItsTab()
+        {
+            this.Member<UltraComboEditor>("cmbCloseButtonStyle").SelectedIndex = 4;
+            Assert.Equal(TabCloseButtonLocation.Tabs, this.Tabs.CloseButtonLocation);
+            // The first tab ends in its close button: the caption, its padding and the button; the tab row is above the page.
+            int right = TextRenderer.MeasureText(this.Tabs.Tabs[0].Text, this.Tabs.Font).Width + 34;
+            int middle = (this.Tabs.SelectedTab.TabPage.Top - 1) / 2;
+            typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.Tabs, new object[] { new MouseEventArgs(MouseButtons.Left, 1, right - 11, middle, 0) });
+            Assert.False(this.Tabs.Tabs[0].Visible);
+            Assert.Same(this.Tabs.Tabs[1], this.Tabs.SelectedTab);
+        }
     }
 }

@@ -91,6 +91,19 @@ Public Class PrintDemoTests
     End Sub
 
     <Fact>
+    Public Sub MyCalendars_ListsTheGeneratedOwners_EachWithAppointments()
+        Run(Sub(main, child)
+                Dim tree = Member(Of UltraTree)(main, "treCalendarList")
+                Assert.Equal(21, tree.Nodes.Count)
+                Assert.Equal("Owner 20", tree.Nodes(20).Text)
+                For i = 1 To tree.Nodes.Count - 1
+                    Dim owner = child.CalendarInfo.Owners(tree.Nodes(i).Key)
+                    Assert.NotEmpty(child.CalendarInfo.GetAppointmentsInRange(Date.Today.AddMonths(-1), Date.Today.AddMonths(12), owner))
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CalendarTools_SwitchTheViewAndTheTimeSlots()
         Run(Sub(main, child)
                 Dim tabs = Member(Of UltraTabControl)(child, "tabCalendarControls")

@@ -87,14 +87,20 @@ namespace WinSchedulePrintDemo.Tests
         }
 
         [Fact]
-        public void MyCalendars_ListsTheUnassignedOwner()
+        public void MyCalendars_ListsTheUnassignedOwnerAndTheGeneratedOwners_EachWithAppointments()
         {
             Run((main, child) =>
             {
                 UltraTree tree = Member<UltraTree>(main, "treCalendarList");
-                Assert.Equal(1, tree.Nodes.Count);
+                Assert.Equal(21, tree.Nodes.Count);
                 Assert.Equal(WinSchedulePrintDemo.Properties.Resources.Unassigned, tree.Nodes[0].Text);
-                Assert.Equal(CheckState.Checked, tree.Nodes[0].CheckedState);
+                Assert.Equal("Owner 1", tree.Nodes[1].Text);
+                for (int i = 1; i < tree.Nodes.Count; i++)
+                {
+                    Assert.Equal(CheckState.Checked, tree.Nodes[i].CheckedState);
+                    Owner owner = child.CalendarInfo.Owners[tree.Nodes[i].Key];
+                    Assert.NotEmpty(child.CalendarInfo.GetAppointmentsInRange(DateTime.Today.AddMonths(-1), DateTime.Today.AddMonths(12), owner));
+                }
             });
         }
 

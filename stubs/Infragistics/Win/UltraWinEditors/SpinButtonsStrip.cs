@@ -22,6 +22,8 @@ namespace Infragistics.Win.UltraWinEditors
 			this.repeat.Tick += this.Repeat;
 			this.Width = 16;
 			this.Cursor = Cursors.Default;
+			// Part of its editor: Tab passes it by and leaves the editor.
+			this.TabStop = false;
 		}
 
 		/// <summary>Shows the owner's spin buttons at its left or right edge, on the right before a space kept there (a drop-down arrow); shown: false takes them away; spin gets +1 or -1; settings (may be null) say whether holding a button speeds up.</summary>

@@ -38,7 +38,7 @@ namespace Infragistics.Win.UltraWinEditors
 					}
 					bool wasNull = this.isNull;
 					this.isNull = false;
-					// A date outside MinDate..MaxDate is held at the nearest bound (the picker would throw).
+					// A date outside MinDate..MaxDate is held at the nearest bound.
 					DateTime date = Convert.ToDateTime(value);
 					DateTime previous = base.Value;
 					base.Value = date < this.MinDate ? this.MinDate : date > this.MaxDate ? this.MaxDate : date;
@@ -52,11 +52,21 @@ namespace Infragistics.Win.UltraWinEditors
 			}
 		}
 
-		/// <summary>A date the user picks or types (the picker's own change) fills an empty editor again; every change redraws it.</summary>
+		/// <summary>
+		/// A date the user picks or types (the picker's own change) fills an empty editor again and, outside MinDate..MaxDate, is held
+		/// as the Value setter holds it (raising ValueChanged once, with the held date); every change redraws it.
+		/// </summary>
 		protected override void OnValueChanged(EventArgs eventargs)
 		{
 			if (!this.settingValue)
+			{
 				this.isNull = false;
+				if (base.Value < this.MinDate || base.Value > this.MaxDate)
+				{
+					this.Value = base.Value;
+					return;
+				}
+			}
 			this.Invalidate();
 			base.OnValueChanged(eventargs);
 		}
@@ -108,6 +118,24 @@ namespace Infragistics.Win.UltraWinEditors
 			if (left > 0 && !onArrow)
 				e = new MouseEventArgs(e.Button, e.Clicks, e.X - left, e.Y, e.Delta);
 			base.OnMouseDown(e);
+		}
+
+		private DateTime minDate = DateTimePicker.MinimumDateTime, maxDate = DateTimePicker.MaximumDateTime;
+
+		/// <summary>
+		/// The editor's limits, kept here: the picker's own MinDate..MaxDate stay wide, as it throws on a date part typed past them
+		/// (OnValueChanged holds such a date instead). A limit set past the date holds it, as the picker's own does.
+		/// </summary>
+		public new DateTime MinDate
+		{
+			get { return this.minDate; }
+			set { this.minDate = value; if (base.Value < value) base.Value = value; }
+		}
+
+		public new DateTime MaxDate
+		{
+			get { return this.maxDate; }
+			set { this.maxDate = value; if (base.Value > value) base.Value = value; }
 		}
 
 		public DateTime DateTime

@@ -1,5 +1,5 @@
 // Stand-in for the vendor control library (not its code): band headers (the rest of the grid is in UltraGrid.cs). A band whose
-// HeaderVisible is set shows a line above its column (and group) headers, across its columns, with its header's caption (the
+// HeaderVisible is set shows a line above its column (and group) headers or its card area, across its columns, with its header's caption (the
 // band's key until a caption is set). EditHeader finds a band or group header's place here to put its edit box over it.
 using System.Collections.Generic;
 using System.Drawing;
@@ -26,10 +26,10 @@ namespace Infragistics.Win.UltraWinGrid
 			return header is BandHeader && header.Band != null ? header.Band.Key : null;
 		}
 
-		/// <summary>The span of the band's shown columns on the line at y.</summary>
+		/// <summary>The span of the band's shown columns on the line at y (of its card area, in card view).</summary>
 		private Rectangle BandHeaderBounds(UltraGridBand band, int y)
 		{
-			List<KeyValuePair<UltraGridColumn, Rectangle>> cells = this.GetCellBounds(band, y);
+			List<KeyValuePair<UltraGridColumn, Rectangle>> cells = band.CardView ? new List<KeyValuePair<UltraGridColumn, Rectangle>>() : this.GetCellBounds(band, y);
 			if (cells.Count == 0)
 				return new Rectangle(this.RowIndent(band), y, System.Math.Max(0, this.RowsAreaWidth - this.RowIndent(band)), this.LineHeight);
 			return cells.Select(c => c.Value).Aggregate(Rectangle.Union);

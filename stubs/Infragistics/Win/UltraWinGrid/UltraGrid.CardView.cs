@@ -22,7 +22,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (!rows.Band.CardView)
 				return false;
 			int left = this.RowIndent(rows.Band);
-			UltraGridCardArea area = UltraGridCardArea.Build(rows, this.displayLayout.Override, left, Math.Max(0, this.ClientSize.Width - left), this.ClientSize.Height - lines.Count(l => l is GroupByBox) * this.LineHeight, this.LineHeight, this.Font);
+			UltraGridCardArea area = UltraGridCardArea.Build(rows, this.displayLayout.Override, left, Math.Max(0, this.ClientSize.Width - left), this.ClientSize.Height - lines.Count(l => l is GroupByBox || (l is BandHeaderLine && ((BandHeaderLine)l).Rows == rows)) * this.LineHeight, this.LineHeight, this.Font);
 			if (area != null)
 				for (int i = 0; i < area.LineCount; i++)
 					lines.Add(area);
@@ -313,9 +313,10 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 				graphics.DrawRectangle(highlighted && card.Caption.IsEmpty ? SystemPens.Highlight : SystemPens.ControlDarkDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
 			}
-			Rectangle bar = Moved(area.Scrollbar, top);
-			if (bar.IsEmpty)
+			// An area without its bar has none to draw (an empty rectangle moved below the top is no longer empty).
+			if (area.Scrollbar.IsEmpty)
 				return;
+			Rectangle bar = Moved(area.Scrollbar, top);
 			graphics.FillRectangle(SystemBrushes.ControlLight, bar);
 			ControlPaint.DrawScrollButton(graphics, new Rectangle(bar.X, bar.Y, this.LineHeight, bar.Height), ScrollButton.Left, area.FirstColumn > 0 ? ButtonState.Normal : ButtonState.Inactive);
 			ControlPaint.DrawScrollButton(graphics, new Rectangle(bar.Right - this.LineHeight, bar.Y, this.LineHeight, bar.Height), ScrollButton.Right, area.FirstColumn + area.VisibleColumns < area.TotalColumns ? ButtonState.Normal : ButtonState.Inactive);

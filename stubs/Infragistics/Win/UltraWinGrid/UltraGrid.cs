@@ -1065,9 +1065,12 @@ namespace Infragistics.Win.UltraWinGrid
 			AllowAddNew addNew = this.GetAllowAddNew(rows.Band);
 			bool addRow = rows.List != null && addNew != AllowAddNew.No && addNew != AllowAddNew.Yes;
 			bool addRowOnTop = addNew == AllowAddNew.FixedAddRowOnTop || addNew == AllowAddNew.TemplateOnTop || addNew == AllowAddNew.TemplateOnTopWithTabRepeat;
-			if ((rows.Count == 0 && !addRow) || rows.Band.HiddenResolved || this.AddCardAreaLines(rows, lines))
+			if ((rows.Count == 0 && !addRow) || rows.Band.HiddenResolved)
 				return;
+			// The band header shows above a card area as above the column headers.
 			this.AddBandHeaderLine(rows, lines);
+			if (this.AddCardAreaLines(rows, lines))
+				return;
 			if (rows.Band.ColHeadersVisible)
 			{
 				this.AddGroupHeaderLine(rows, lines);
@@ -2205,7 +2208,7 @@ namespace Infragistics.Win.UltraWinGrid
 			this.Invalidate();
 		}
 
-		/// <summary>Ends edit mode: with commit the edited value goes to the cell (its text converted to the column's type; a text the type refuses raises Error and keeps the value), then AfterExitEditMode.</summary>
+		/// <summary>Ends edit mode: with commit the edited value goes to the cell (its text converted to the column's type; a text the type, or a validated drop-down's list, refuses raises Error and keeps the value), then AfterExitEditMode.</summary>
 		internal void EndCellEdit(bool commit)
 		{
 			if (this.editControl == null || this.endingEdit)
@@ -2216,6 +2219,7 @@ namespace Infragistics.Win.UltraWinGrid
 				UltraGridCell cell = this.editCell;
 				Control control = this.editControl;
 				bool hadFocus = control.ContainsFocus;
+				string text = control.Text;
 				ComboBox combo = control as ComboBox;
 				object newValue = null;
 				bool converted = true;
@@ -2232,6 +2236,8 @@ namespace Infragistics.Win.UltraWinGrid
 					newValue = control.Text;
 				else if (commit && combo != null && (typedItem = combo.Items.OfType<ValueListItem>().FirstOrDefault(i => string.Equals(i.DisplayText, combo.Text, StringComparison.CurrentCultureIgnoreCase))) != null)
 					newValue = typedItem.DataValue;
+				else if (commit && combo != null && cell.Column.Style == ColumnStyle.DropDownValidate && combo.Text.Length > 0)
+					converted = false; // a validated drop-down takes only its list's items
 				else if (commit)
 					converted = this.TryConvert(cell.Column, control.Text, out newValue);
 				this.editControl = null;
@@ -2240,6 +2246,9 @@ namespace Infragistics.Win.UltraWinGrid
 					this.editAutoSuggest.Remove();
 				this.editAutoSuggest = null;
 				cell.ExitEditMode();
+				// A list cell left showing the text it had is unchanged (its value need not be an item's data value).
+				if (combo != null && !hosted && text == cell.Text)
+					commit = false;
 				if (!hosted)
 				{
 					EditorWithText lent = cell.EditorResolved as EditorWithText;
@@ -2253,7 +2262,7 @@ namespace Infragistics.Win.UltraWinGrid
 				if (commit && converted)
 					this.CommitCellValue(cell, newValue);
 				else if (commit)
-					this.OnDataError(new FormatException("'" + control.Text + "' is not a valid " + cell.Column.DataType.Name + " for " + (cell.Column.Header.Caption ?? cell.Column.Key) + "."));
+					this.OnDataError(new FormatException("'" + text + "' is not " + (cell.Column.Style == ColumnStyle.DropDownValidate ? "an item of the list" : "a valid " + cell.Column.DataType.Name) + " for " + (cell.Column.Header.Caption ?? cell.Column.Key) + "."));
 				if (this.AfterExitEditMode != null)
 					this.AfterExitEditMode(this, EventArgs.Empty);
 				this.Invalidate();
@@ -2298,7 +2307,7 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
-		/// <summary>Writes an edited value: a filter cell sets its column's filter; otherwise BeforeCellUpdate (which can cancel), a value typed in the add row first adds a row, the cell takes the value (raising AfterCellUpdate) and InitializeRow is raised again; the row is updated when another row becomes active or the grid loses focus.</summary>
+		/// <summary>Writes an edited value: a filter cell sets its column's filter; otherwise BeforeCellUpdate (which can cancel), a value typed in the add row first adds a row, the cell takes the value, InitializeRow is raised again and then AfterCellUpdate; the row is updated when another row becomes active or the grid loses focus.</summary>
 		private void CommitCellValue(UltraGridCell cell, object newValue)
 		{
 			UltraGridRow row = cell.Row;
@@ -2328,20 +2337,22 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 			try
 			{
-				cell.Value = newValue;
+				if (!cell.Store(newValue))
+					return;
 			}
 			catch (Exception exception)
 			{
 				// The cell raised Error (a data error) and no handler cancelled it: the grid shows its message.
-				if (!(exception is ArgumentException || exception is FormatException || exception is InvalidCastException || exception is System.Data.DataException))
+				if (!(exception is ArgumentException || exception is FormatException || exception is InvalidCastException || exception is OverflowException || exception is System.Data.DataException))
 					throw;
 				this.ShowDataErrorMessage(exception);
 				return;
 			}
 			row.HasPendingUpdate = true;
-			// The row is initialized again with its new value (InitializeRow, unless the event manager has it off).
+			// The row is initialized again with its new value (InitializeRow, unless the event manager has it off), before AfterCellUpdate.
 			if (this.EventManager.IsEnabled(GridEventIds.InitializeRow))
 				this.ReinitializeRow(row);
+			this.OnAfterCellUpdate(new CellEventArgs(cell));
 			this.Invalidate();
 		}
 

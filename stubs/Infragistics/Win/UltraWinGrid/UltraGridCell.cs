@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a grid cell: its value is the column's field of the row's list object (an add-row cell's DBNull or default until set; shown through the column's value list); a value the field refuses raises the grid's Error event, one it takes raises AfterCellUpdate.
+// Stand-in for the vendor control library (not its code): a grid cell: its value is the column's field of the row's list object (an add-row cell's DBNull or default until set; shown through the column's value list); a value the field refuses raises the grid's Error event, one it takes (as the field's type) raises AfterCellUpdate.
 using System;
 
 namespace Infragistics.Win.UltraWinGrid
@@ -40,31 +40,39 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 			set
 			{
-				if (!object.Equals(this.Value, value))
-					UltraGridRow.FilterInputVersion++;
-				if (this.Column.Property == null || this.Row.ListObject == null)
-				{
-					this.unboundValue = value;
-					if (this.Row.Grid != null)
-						this.Row.Grid.OnAfterCellUpdate(new CellEventArgs(this));
-					return;
-				}
-				try
-				{
-					this.Column.Property.SetValue(this.Row.ListObject, value);
-				}
-				catch (Exception exception)
-				{
-					ErrorEventArgs e = new ErrorEventArgs(exception) { ErrorType = ErrorType.Data };
-					if (this.Row.Grid != null)
-						this.Row.Grid.OnError(e);
-					if (!e.Cancel)
-						throw;
-					return;
-				}
-				if (this.Row.Grid != null)
+				if (this.Store(value) && this.Row.Grid != null)
 					this.Row.Grid.OnAfterCellUpdate(new CellEventArgs(this));
 			}
+		}
+
+		/// <summary>Writes the value without raising AfterCellUpdate (the grid's edit raises it once the row is initialized again); false when an Error handler cancelled a value the field refused.</summary>
+		internal bool Store(object value)
+		{
+			if (!object.Equals(this.Value, value))
+				UltraGridRow.FilterInputVersion++;
+			if (this.Column.Property == null || this.Row.ListObject == null)
+			{
+				this.unboundValue = value;
+				return true;
+			}
+			try
+			{
+				// A value of another type (a list item's data value) is written as the field's type: 6 to a text field writes "6".
+				Type type = System.Nullable.GetUnderlyingType(this.Column.Property.PropertyType) ?? this.Column.Property.PropertyType;
+				if (value is IConvertible && !(value is DBNull) && !type.IsInstanceOfType(value) && !type.IsEnum && typeof(IConvertible).IsAssignableFrom(type))
+					value = Convert.ChangeType(value, type, System.Globalization.CultureInfo.CurrentCulture);
+				this.Column.Property.SetValue(this.Row.ListObject, value);
+			}
+			catch (Exception exception)
+			{
+				ErrorEventArgs e = new ErrorEventArgs(exception) { ErrorType = ErrorType.Data };
+				if (this.Row.Grid != null)
+					this.Row.Grid.OnError(e);
+				if (!e.Cancel)
+					throw;
+				return false;
+			}
+			return true;
 		}
 
 		/// <summary>The cell's text; the stand-in applies no input mask, so every mode gives the displayed text.</summary>

@@ -3,7 +3,9 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class UltraGridOverride
 	{
-		public SummaryDisplayAreas SummaryDisplayArea { get; set; }
+		/// <summary>Where the summaries show; a change draws the grid again.</summary>
+		public SummaryDisplayAreas SummaryDisplayArea { get { return this.summaryDisplayArea; } set { this.summaryDisplayArea = value; this.Repaint(); } }
+		private SummaryDisplayAreas summaryDisplayArea;
 		public Appearance GroupBySummaryValueAppearance { get; set; } = new Appearance();
 		public GroupBySummaryDisplayStyle GroupBySummaryDisplayStyle { get; set; }
 		public int SummaryFooterSpacingBefore { get; set; }

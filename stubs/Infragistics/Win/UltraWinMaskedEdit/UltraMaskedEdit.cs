@@ -52,11 +52,7 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 				DateTimeIncrement step = this.SpinIncrement as DateTimeIncrement ?? new DateTimeIncrement(0, 0, 1, 0, 0, 0, 0);
 				d = d.AddYears(direction * step.Years).AddMonths(direction * step.Months).AddDays(direction * step.Days).AddHours(direction * step.Hours)
 					.AddMinutes(direction * step.Minutes).AddSeconds(direction * step.Seconds).AddMilliseconds(direction * step.Milliseconds);
-				if (this.MaxValue is DateTime && d > (DateTime)this.MaxValue)
-					d = this.SpinWrap && this.MinValue is DateTime ? (DateTime)this.MinValue : (DateTime)this.MaxValue;
-				else if (this.MinValue is DateTime && d < (DateTime)this.MinValue)
-					d = this.SpinWrap && this.MaxValue is DateTime ? (DateTime)this.MaxValue : (DateTime)this.MinValue;
-				this.Value = d;
+				this.Value = this.Held(d, this.SpinWrap);
 				return;
 			}
 			decimal n;
@@ -68,6 +64,24 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 			else if (this.MinValue != null && n < Convert.ToDecimal(this.MinValue))
 				n = Convert.ToDecimal(this.SpinWrap && this.MaxValue != null ? this.MaxValue : this.MinValue);
 			this.Value = n;
+		}
+
+		/// <summary>The date held within MinValue..MaxValue: past MaxValue it is MaxValue (MinValue with wrap), and the same below MinValue.</summary>
+		private DateTime Held(DateTime d, bool wrap)
+		{
+			if (this.MaxValue is DateTime && d > (DateTime)this.MaxValue)
+				return wrap && this.MinValue is DateTime ? (DateTime)this.MinValue : (DateTime)this.MaxValue;
+			if (this.MinValue is DateTime && d < (DateTime)this.MinValue)
+				return wrap && this.MaxValue is DateTime ? (DateTime)this.MaxValue : (DateTime)this.MinValue;
+			return d;
+		}
+
+		/// <summary>On leaving, a typed date outside MinValue..MaxValue is held at the nearest limit (shown as the value).</summary>
+		protected override void OnValidating(CancelEventArgs e)
+		{
+			if (this.value is DateTime)
+				this.Value = this.Held((DateTime)this.value, false);
+			base.OnValidating(e);
 		}
 
 		/// <summary>The Up and Down keys spin the value.</summary>

@@ -126,7 +126,24 @@ namespace Infragistics.Win.UltraWinTabControl
 		}
 		public Appearance Appearance { get; set; } = new Appearance();
 		public DefaultableInteger SpaceBeforeTabs { get; set; }
-		public Infragistics.Win.UltraWinTabs.TextOrientation TextOrientation { get; set; }
+		private Infragistics.Win.UltraWinTabs.TextOrientation? textOrientationValue;
+
+		/// <summary>How the captions are written (Horizontal until set); side tabs whose orientation is not set turn their captions to run along the side.</summary>
+		public Infragistics.Win.UltraWinTabs.TextOrientation TextOrientation
+		{
+			get { return this.textOrientationValue ?? Infragistics.Win.UltraWinTabs.TextOrientation.Horizontal; }
+			set
+			{
+				this.textOrientationValue = value;
+				this.OnHeaderChanged();
+			}
+		}
+
+		/// <summary>Whether the captions of the side tabs are turned: each tab is then as long as its caption and the column one tab high wide.</summary>
+		private bool CaptionsTurned
+		{
+			get { return this.TabsAtSide && this.textOrientationValue == null; }
+		}
 
 		// Settings of the tab area and its buttons (the stand-in keeps what is set; it draws one row of captions).
 		public bool AllowTabMoving { get; set; }
@@ -359,10 +376,10 @@ namespace Infragistics.Win.UltraWinTabControl
 			return visible;
 		}
 
-		/// <summary>Whether the tabs carry a close button (CloseButtonLocation Tab, unless TabCloseButtonVisibility is Never).</summary>
+		/// <summary>Whether the tabs carry a close button (CloseButtonLocation Tab or Tabs, unless TabCloseButtonVisibility is Never).</summary>
 		private bool TabsHaveCloseButtons
 		{
-			get { return this.CloseButtonLocationResolved == Infragistics.Win.UltraWinTabs.TabCloseButtonLocation.Tab && this.TabCloseButtonVisibility != Infragistics.Win.UltraWinTabs.TabCloseButtonVisibility.Never; }
+			get { return (this.CloseButtonLocationResolved == Infragistics.Win.UltraWinTabs.TabCloseButtonLocation.Tab || this.CloseButtonLocationResolved == Infragistics.Win.UltraWinTabs.TabCloseButtonLocation.Tabs) && this.TabCloseButtonVisibility != Infragistics.Win.UltraWinTabs.TabCloseButtonVisibility.Never; }
 		}
 
 		/// <summary>Where the close buttons show: as set, or for Default on the tabs when AllowTabClosing is on (else none).</summary>
@@ -394,7 +411,7 @@ namespace Infragistics.Win.UltraWinTabControl
 		/// <summary>Whether the shown tab has its close button now (not on a tab cut off at the end of the row).</summary>
 		private bool HasCloseButton(HeaderItem item)
 		{
-			return this.ShowsCloseButton(item.Tab) && (this.IsMultiRow || item.Bounds.Width >= this.GetTabWidth(item.Tab));
+			return this.ShowsCloseButton(item.Tab) && (this.IsMultiRow || this.CaptionsTurned || item.Bounds.Width >= this.GetTabWidth(item.Tab));
 		}
 
 		private int GetTabWidth(UltraTab tab)
@@ -449,26 +466,26 @@ namespace Infragistics.Win.UltraWinTabControl
 			get { return this.TabOrientation == Infragistics.Win.UltraWinTabs.TabOrientation.RightTop || this.TabOrientation == Infragistics.Win.UltraWinTabs.TabOrientation.RightBottom; }
 		}
 
-		/// <summary>The side tabs: a column as wide as the widest caption (at most half the control), scrolled from its first
+		/// <summary>The side tabs: a column as wide as the widest caption, or one tab high for turned captions (at most half the control), scrolled from its first
 		/// shown tab; below them a row of the buttons (scroll buttons while the tabs don't fit).</summary>
 		private System.Collections.Generic.List<HeaderItem> LayOutSideTabs(System.Collections.Generic.List<UltraTab> visible, int[] widths, int spacing, System.Collections.Generic.List<HeaderPart> buttons, int thumbWidth)
 		{
 			System.Collections.Generic.List<HeaderItem> items = new System.Collections.Generic.List<HeaderItem>();
 			int height = HeaderHeight;
-			int[] heights = Enumerable.Repeat(height, visible.Count).ToArray();
+			int[] heights = this.CaptionsTurned ? widths : Enumerable.Repeat(height, visible.Count).ToArray();
 			if (this.ScrollButtons != Infragistics.Win.UltraWinTabs.TabScrollButtons.None
-				&& (this.ScrollButtons == Infragistics.Win.UltraWinTabs.TabScrollButtons.Always || visible.Count * (height + spacing) > this.ClientSize.Height - (buttons.Count > 0 ? height : 0)))
+				&& (this.ScrollButtons == Infragistics.Win.UltraWinTabs.TabScrollButtons.Always || heights.Sum() + visible.Count * spacing > this.ClientSize.Height - (buttons.Count > 0 ? height : 0)))
 				buttons.InsertRange(0, this.GetScrollParts());
 			int buttonsWidth = buttons.Sum(part => part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth);
-			int column = Math.Min(Math.Max(buttonsWidth, widths.Length > 0 ? widths.Max() : 0), this.ClientSize.Width / 2);
+			int column = Math.Min(Math.Max(buttonsWidth, this.CaptionsTurned ? height : widths.Length > 0 ? widths.Max() : 0), this.ClientSize.Width / 2);
 			int x = this.TabsAtRight ? this.ClientSize.Width - column : 0;
 			int area = Math.Max(0, this.ClientSize.Height - (buttons.Count > 0 ? height : 0));
 			this.firstTab = Math.Max(0, Math.Min(this.firstTab, this.GetLastFirstTab(heights, spacing, area)));
 			int y = 0;
-			for (int i = this.firstTab; i < visible.Count && (y == 0 || y + height <= area); i++)
+			for (int i = this.firstTab; i < visible.Count && (y == 0 || y + heights[i] <= area); i++)
 			{
-				items.Add(new HeaderItem { Part = HeaderPart.Tab, Tab = visible[i], Bounds = new Rectangle(x, y, column, height) });
-				y += height + spacing;
+				items.Add(new HeaderItem { Part = HeaderPart.Tab, Tab = visible[i], Bounds = new Rectangle(x, y, column, heights[i]) });
+				y += heights[i] + spacing;
 			}
 			int buttonX = x;
 			foreach (HeaderPart part in buttons)
@@ -709,11 +726,26 @@ namespace Infragistics.Win.UltraWinTabControl
 						Rectangle textBounds = bounds;
 						if (this.TabsHaveCloseButtons)
 						{
-							textBounds.Width -= CloseGlyphWidth;
+							if (this.CaptionsTurned)
+								textBounds.Height -= CloseGlyphWidth;
+							else
+								textBounds.Width -= CloseGlyphWidth;
 							if (this.HasCloseButton(item))
-								DrawCross(e.Graphics, GetTabCloseBounds(bounds), fore);
+								DrawCross(e.Graphics, this.GetTabCloseBounds(bounds), fore);
 						}
-						TextRenderer.DrawText(e.Graphics, item.Tab.Text, this.Font, textBounds, fore, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis | TextFormatFlags.SingleLine);
+						if (this.CaptionsTurned)
+						{
+							// The caption turned a quarter clockwise, reading down the tab.
+							System.Drawing.Drawing2D.GraphicsState state = e.Graphics.Save();
+							e.Graphics.TranslateTransform(textBounds.Right, textBounds.Top);
+							e.Graphics.RotateTransform(90);
+							using (StringFormat turned = new StringFormat(StringFormatFlags.NoWrap) { Alignment = StringAlignment.Center, LineAlignment = StringAlignment.Center, Trimming = StringTrimming.EllipsisCharacter })
+							using (SolidBrush text = new SolidBrush(fore))
+								e.Graphics.DrawString(item.Tab.Text, this.Font, text, new RectangleF(0, 0, textBounds.Height, textBounds.Width), turned);
+							e.Graphics.Restore(state);
+						}
+						else
+							TextRenderer.DrawText(e.Graphics, item.Tab.Text, this.Font, textBounds, fore, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis | TextFormatFlags.SingleLine);
 						break;
 					case HeaderPart.New:
 						e.Graphics.DrawRectangle(SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
@@ -771,8 +803,11 @@ namespace Infragistics.Win.UltraWinTabControl
 			return fallback;
 		}
 
-		private static Rectangle GetTabCloseBounds(Rectangle tabBounds)
+		/// <summary>The close button at the end of the tab's caption: its right end, or its bottom where the caption is turned.</summary>
+		private Rectangle GetTabCloseBounds(Rectangle tabBounds)
 		{
+			if (this.CaptionsTurned)
+				return new Rectangle(tabBounds.X + (tabBounds.Width - CloseGlyphWidth) / 2 + 2, tabBounds.Bottom - CloseGlyphWidth - 2, CloseGlyphWidth - 4, CloseGlyphWidth - 4);
 			return new Rectangle(tabBounds.Right - CloseGlyphWidth - 2, tabBounds.Y + (tabBounds.Height - CloseGlyphWidth) / 2 + 2, CloseGlyphWidth - 4, CloseGlyphWidth - 4);
 		}
 
@@ -981,7 +1016,7 @@ namespace Infragistics.Win.UltraWinTabControl
 				switch (item.Part)
 				{
 					case HeaderPart.Tab:
-						if (this.HasCloseButton(item) && GetTabCloseBounds(item.Bounds).Contains(e.Location))
+						if (this.HasCloseButton(item) && this.GetTabCloseBounds(item.Bounds).Contains(e.Location))
 							this.CloseTab(item.Tab);
 						else
 						{

@@ -515,17 +515,24 @@ namespace Infragistics.Win.UltraWinToolbars
 					groupButton.DropDownClosed += (sender, e) => this.manager.OnAfterRibbonGroupCloseUp(shownGroup);
 					strip.Items.Add(groupButton);
 				}
-			ToolStripDropDownButton customize = new ToolStripDropDownButton("\u25BE") { ShowDropDownArrow = false, ToolTipText = "Customize Quick Access Toolbar" };
-			foreach (ToolBase instance in qat.ContextMenuTools)
+			// No tooltip: Mono keeps it up over the menu, where it takes the first click (as for drop-down tools in ToolItems).
+			ToolStripDropDownButton customize = new ToolStripDropDownButton("\u25BE") { ShowDropDownArrow = false, AutoToolTip = false };
+			customize.DropDownItems.Add(new ToolStripSeparator());
+			// Filled as it opens, so that it offers what the customization provider allows now.
+			customize.DropDownOpening += (s, ev) =>
 			{
-				ToolBase tool = ToolItems.Resolve(this.manager, instance);
-				ToolStripMenuItem item = new ToolStripMenuItem(tool.SharedProps.Caption ?? tool.Key) { Checked = qat.Tools.Exists(tool.Key) };
-				item.Click += (sender, e) => this.ToggleOnQuickAccessToolbar(tool);
-				customize.DropDownItems.Add(item);
-			}
-			if (customize.DropDownItems.Count > 0)
-				customize.DropDownItems.Add(new ToolStripSeparator());
-			this.AddRibbonCommands(customize.DropDownItems, null);
+				customize.DropDownItems.Clear();
+				foreach (ToolBase instance in qat.ContextMenuTools)
+				{
+					ToolBase tool = ToolItems.Resolve(this.manager, instance);
+					ToolStripMenuItem item = new ToolStripMenuItem(tool.SharedProps.Caption ?? tool.Key) { Checked = qat.Tools.Exists(tool.Key) };
+					item.Click += (sender, e) => this.ToggleOnQuickAccessToolbar(tool);
+					customize.DropDownItems.Add(item);
+				}
+				if (customize.DropDownItems.Count > 0)
+					customize.DropDownItems.Add(new ToolStripSeparator());
+				this.AddRibbonCommands(customize.DropDownItems, null);
+			};
 			strip.Items.Add(customize);
 			strip.ContextMenuStrip = this.RibbonMenu;
 			ToolBadges.Attach(strip, this.manager, qat.NotificationBadgeSettings);

@@ -10,7 +10,9 @@ namespace Infragistics.Win.UltraWinToolbars
 			this.Width = toolbar.DockedContentExtent > 0 ? toolbar.DockedContentExtent : 200;
 			this.Height = toolbar.DockedContentExtent > 0 ? toolbar.DockedContentExtent : 200;
 			TaskPaneTool selected = toolbar.SelectedTaskPaneTool;
-			Panel content = new Panel { Dock = DockStyle.Fill };
+			// The extent is the content's (the header comes above it). The content has that size before the tools' controls move in and keeps it
+			// as the pane takes content and header in one layout: a control passes through no other height (a list taller for a moment scrolls back).
+			Panel content = new Panel { Dock = DockStyle.Fill, Size = this.Size };
 			MenuStrip header = new MenuStrip { Dock = DockStyle.Top };
 			foreach (ToolBase instance in toolbar.Tools)
 			{
@@ -42,8 +44,8 @@ namespace Infragistics.Win.UltraWinToolbars
 				}
 				header.Items.Add(pick);
 			}
-			this.Controls.Add(content);
-			this.Controls.Add(header);
+			this.Height += header.GetPreferredSize(this.Size).Height;
+			this.Controls.AddRange(new Control[] { content, header });
 		}
 	}
 }

@@ -18,7 +18,7 @@ namespace Infragistics.Win.UltraWinToolbars
 			this.LayoutStyle = vertical ? ToolStripLayoutStyle.VerticalStackWithOverflow : ToolStripLayoutStyle.Flow;
 			foreach (ToolBase instance in toolbar.NonInheritedTools)
 			{
-				ToolStripItem item = ToolItems.Create(manager, instance, true, RibbonToolSize.Normal);
+				ToolStripItem item = ToolItems.Create(manager, instance, true, manager.UseLargeImagesOnToolbar ? RibbonToolSize.Large : RibbonToolSize.Normal);
 				if (item == null)
 					continue;
 				if (instance.InstanceProps.IsFirstInGroup && this.Items.Count > 0)

@@ -140,7 +140,14 @@ namespace Infragistics.Win.UltraWinToolbars
 		public int ShowFullMenusDelay { get; set; }
 		public ToolbarStyle Style { get; set; }
 		public bool UseAppStyling { get; set; } = true;
-		public bool UseLargeImagesOnToolbar { get; set; }
+		private bool useLargeImagesOnToolbar;
+
+		/// <summary>The toolbars show their tools' large images (the dock areas show them again).</summary>
+		public bool UseLargeImagesOnToolbar
+		{
+			get { return this.useLargeImagesOnToolbar; }
+			set { this.useLargeImagesOnToolbar = value; this.RequestRefresh(); }
+		}
 		public string StyleLibraryName { get; set; }
 		public MiniToolbar MiniToolbar { get; } = new MiniToolbar();
 		public RuntimeCustomizationOptions RuntimeCustomizationOptions { get; set; }
