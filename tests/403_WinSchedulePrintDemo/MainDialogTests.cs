@@ -1,5 +1,6 @@
 using System;
 using System.Globalization;
+using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
 using Infragistics.Win.UltraWinEditors;
@@ -129,6 +130,33 @@ namespace WinSchedulePrintDemo.Tests
                 Assert.True(space.Handled);
                 Assert.Equal(CheckState.Checked, annNode.CheckedState);
                 Assert.Equal(CheckState.Checked, bobNode.CheckedState);
+            });
+        }
+
+        [Fact]
+        public void DayView_ShowsThreeOwnerGroups_AndItsScrollBarBringsInTheLastOwner()
+        {
+            Run((main, child) =>
+            {
+                UltraDayView view = (UltraDayView)typeof(CalendarInfoDialog).GetProperty("ultraDayView1", Flags).GetValue(child);
+                Func<System.Collections.Generic.HashSet<string>> ownersInView = () =>
+                {
+                    view.Refresh();
+                    System.Collections.Generic.HashSet<string> keys = new System.Collections.Generic.HashSet<string>();
+                    for (int x = 0; x < view.ClientSize.Width; x += 5)
+                    {
+                        Owner owner = view.OwnerFromPoint(new System.Drawing.Point(x, view.ClientSize.Height / 2));
+                        if (owner != null)
+                            keys.Add(owner.Key);
+                    }
+                    return keys;
+                };
+                Assert.Equal(3, ownersInView().Count);
+                HScrollBar bar = Assert.Single(view.Controls.OfType<HScrollBar>());
+                bar.Value = bar.Maximum - bar.LargeChange + 1;
+                System.Collections.Generic.HashSet<string> last = ownersInView();
+                Assert.Equal(3, last.Count);
+                Assert.Contains("Owner20", last);
             });
         }
 

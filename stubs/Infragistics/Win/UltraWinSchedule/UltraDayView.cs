@@ -143,7 +143,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		/// <summary>Sets the bar's bounds, range and value, each only where it differs (the bars are arranged while the view paints).</summary>
-		private static void SetScrollBar(System.Windows.Forms.VScrollBar bar, System.Drawing.Rectangle bounds, int maximum, int page, int value)
+		private static void SetScrollBar(System.Windows.Forms.ScrollBar bar, System.Drawing.Rectangle bounds, int maximum, int page, int value)
 		{
 			if (bar.Bounds != bounds)
 				bar.Bounds = bounds;
@@ -412,7 +412,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>How many slots show whole below the all-day area.</summary>
 		private int ShownSlots
 		{
-			get { return System.Math.Max(1, (this.ClientSize.Height - this.SlotsTop) / this.SlotHeight); }
+			get { return System.Math.Max(1, (this.ClientSize.Height - this.GroupScrollHeight - this.SlotsTop) / this.SlotHeight); }
 		}
 
 		/// <summary>Scrolls the slots so that the slot of the index is the top one (kept within the slots).</summary>
@@ -450,7 +450,7 @@ namespace Infragistics.Win.UltraWinSchedule
 					return;
 				int width = Infragistics.Win.Touch.UltraTouchProvider.Scale(this, System.Windows.Forms.SystemInformation.VerticalScrollBarWidth);
 				int maximum = this.TimeSlots.Count - 1;
-				SetScrollBar(this.slotScrollBar, new System.Drawing.Rectangle(this.ClientSize.Width - width, this.SlotsTop, width, System.Math.Max(0, this.ClientSize.Height - this.SlotsTop)),
+				SetScrollBar(this.slotScrollBar, new System.Drawing.Rectangle(this.ClientSize.Width - width, this.SlotsTop, width, System.Math.Max(0, this.ClientSize.Height - this.GroupScrollHeight - this.SlotsTop)),
 					maximum, this.ShownSlots, System.Math.Min(this.TopSlotIndex, maximum));
 			}
 			finally
@@ -479,13 +479,70 @@ namespace Infragistics.Win.UltraWinSchedule
 			}
 		}
 
-		/// <summary>The owners whose slots are shown: the visible owners, the unassigned owner first where it is visible (it alone when none is visible).</summary>
+		/// <summary>The owners whose slots are shown: the visible owners, the unassigned owner first where it is visible (it alone when none is visible);
+		/// where PreferredInViewGroupCount is set, that many owner groups from the one the group scroll bar is at.</summary>
 		private System.Collections.Generic.List<Owner> ShownOwners()
 		{
 			System.Collections.Generic.List<Owner> owners = new System.Collections.Generic.List<Owner>(this.CalendarInfo.VisibleOwners);
 			if (owners.Count == 0)
 				owners.Add(this.CalendarInfo.Owners.UnassignedOwner);
-			return owners;
+			int inView = this.GroupsInView(owners.Count);
+			return owners.GetRange(System.Math.Max(0, System.Math.Min(this.firstGroup, owners.Count - inView)), inView);
+		}
+
+		private int firstGroup;
+		private System.Windows.Forms.HScrollBar groupScrollBar;
+
+		/// <summary>How many of the owner groups show at once: at most PreferredInViewGroupCount where it is set.</summary>
+		private int GroupsInView(int groups)
+		{
+			return this.PreferredInViewGroupCount > 0 ? System.Math.Min(groups, this.PreferredInViewGroupCount) : groups;
+		}
+
+		/// <summary>The height of the group scroll bar under the columns (0 while all owner groups show).</summary>
+		private int GroupScrollHeight
+		{
+			get
+			{
+				int groups = System.Math.Max(1, this.CalendarInfo.VisibleOwners.Count);
+				return this.GroupsInView(groups) < groups ? Infragistics.Win.Touch.UltraTouchProvider.Scale(this, System.Windows.Forms.SystemInformation.HorizontalScrollBarHeight) : 0;
+			}
+		}
+
+		/// <summary>While owner groups don't all show, a scroll bar under the columns moves them a group at a time (set while the view paints, like the slots' bar).</summary>
+		private void ArrangeGroupScrolling()
+		{
+			int groups = System.Math.Max(1, this.CalendarInfo.VisibleOwners.Count), inView = this.GroupsInView(groups);
+			bool needed = inView < groups;
+			if (needed && this.groupScrollBar == null)
+			{
+				this.groupScrollBar = new System.Windows.Forms.HScrollBar();
+				this.groupScrollBar.ValueChanged += (sender, e) =>
+				{
+					if (this.arrangingSlotScrollBar)
+						return;
+					this.firstGroup = this.groupScrollBar.Value;
+					this.Invalidate();
+				};
+				this.Controls.Add(this.groupScrollBar);
+			}
+			if (this.groupScrollBar == null)
+				return;
+			this.arrangingSlotScrollBar = true;
+			try
+			{
+				if (this.groupScrollBar.Visible != needed)
+					this.groupScrollBar.Visible = needed;
+				if (!needed)
+					return;
+				this.firstGroup = System.Math.Max(0, System.Math.Min(this.firstGroup, groups - inView));
+				SetScrollBar(this.groupScrollBar, new System.Drawing.Rectangle(DescriptorWidth, this.ClientSize.Height - this.GroupScrollHeight, System.Math.Max(0, this.SlotsRight - DescriptorWidth), this.GroupScrollHeight),
+					groups - 1, inView, this.firstGroup);
+			}
+			finally
+			{
+				this.arrangingSlotScrollBar = false;
+			}
 		}
 
 		/// <summary>The column under the point: its day and owner (a column for each owner of each day); false outside the slots.</summary>
@@ -754,6 +811,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			System.Collections.Generic.List<Owner> owners = this.ShownOwners();
 			int columns = System.Math.Max(1, days.Count * owners.Count);
 			this.ArrangeSlotScrolling();
+			this.ArrangeGroupScrolling();
 			int width = System.Math.Max(1, (this.SlotsRight - DescriptorWidth) / columns);
 			System.Drawing.Graphics g = e.Graphics;
 			for (int column = 0; column < days.Count * owners.Count; column++)
