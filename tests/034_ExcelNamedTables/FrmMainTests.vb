@@ -104,4 +104,33 @@ Public Class FrmMainTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ExportModifications_HidesTheRowsTheFilterLeavesOut_AfterTheSort()
+        Dim file = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".xlsx")
+        Dim answer As EventHandler = Nothing
+        answer = Sub(s, e)
+                     Dim dialogForm = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "DialogForm")
+                     If dialogForm Is Nothing OrElse Not dialogForm.Visible Then Return
+                     RemoveHandler Application.Idle, answer
+                     Dim dialog = dialogForm.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialogForm)
+                     DirectCast(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog), ComboBox).Text = file
+                     DirectCast(GetType(FileDialog).GetField("openSaveButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog), Button).PerformClick()
+                 End Sub
+        Try
+            Find(Of UltraComboEditor)("cboSortConditionColumn5").SelectedIndex = 1
+            Find(Of UltraComboEditor)("cboFilterColumn6").SelectedIndex = 0
+            AddHandler Application.Idle, answer
+            Find(Of UltraButton)("btnExportModifications").PerformClick()
+
+            Using saved As New ClosedXML.Excel.XLWorkbook(file)
+                Dim rows = saved.Worksheet("Sales").Table(0).DataRange.Rows().ToList()
+                Dim average = rows.Average(Function(r) r.Cell(6).GetDouble())
+                Assert.All(rows, Sub(r) Assert.Equal(r.Cell(6).GetDouble() <= average, r.WorksheetRow().IsHidden))
+            End Using
+        Finally
+            RemoveHandler Application.Idle, answer
+            If System.IO.File.Exists(file) Then System.IO.File.Delete(file)
+        End Try
+    End Sub
+
 End Class

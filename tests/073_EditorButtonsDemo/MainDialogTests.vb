@@ -28,6 +28,15 @@ Public Class MainDialogTests
     End Function
 
     <Fact>
+    Public Sub NumericEditor_KeepsATyped150_AndPlusStepsOnFromIt()
+        Dim editor = dialog.ultraNumericEditor1
+        editor.Text = "150"
+        Raise(editor, "OnLeave", EventArgs.Empty)
+        DirectCast(editor.ButtonsRight("Plus"), EditorButton).PerformClick()
+        Assert.Equal(151D, Convert.ToDecimal(editor.Value))
+    End Sub
+
+    <Fact>
     Public Sub NumericEditor_PlusAndMinusStepTheValue_NotBelowZero()
         Dim editor = dialog.ultraNumericEditor1
         editor.Value = 3
@@ -114,6 +123,15 @@ Public Class MainDialogTests
         Raise(dialog.ultraMonthViewMulti1, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
         Assert.False(calendarButton.IsDroppedDown)
         Assert.Equal(New Date(2024, 3, 20), editor.Value)
+    End Sub
+
+    <Fact>
+    Public Sub DateEditor_CalendarDropDown_OpensOnTheEditorsMonth()
+        dialog.ultraDateTimeEditor1.Value = New Date(2024, 3, 5)
+        DirectCast(dialog.ultraDateTimeEditor1.ButtonsRight("DropDownCalendar"), DropDownEditorButton).DropDown()
+        Dim month = dialog.ultraMonthViewMulti1.VisibleMonths(0).Month
+        Assert.Equal(2024, month.Year.YearNumber)
+        Assert.Equal(3, month.MonthNumber)
     End Sub
 
     <Fact>

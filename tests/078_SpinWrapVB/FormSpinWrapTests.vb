@@ -125,4 +125,33 @@ Public Class FormSpinWrapTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub CalendarComboDateTypedPastTheCalendarsLastDate_IsHeldAtIt()
+        Using form As New FormSpinWrap()
+            form.Show()
+            ' The picker's own change, as typing the year 2051 makes it.
+            DirectCast(form.ultraCalendarCombo1, DateTimePicker).Value = New Date(2051, 12, 17)
+            Assert.Equal(New Date(2050, 8, 15), CDate(form.ultraCalendarCombo1.Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MaskedEditTyping_FillsTheDateMask_AndRefusesWhatItsPlacesDontTake()
+        Using form As New FormSpinWrap()
+            form.Show()
+            Dim edit = form.ultraMaskedEdit1
+            Dim type = Sub(text As String)
+                           edit.SelectAll()
+                           For Each c In text
+                               GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(edit, New Object() {New KeyPressEventArgs(c)})
+                           Next
+                       End Sub
+            type("07041999")
+            Assert.Equal("07/04/1999", edit.Text)
+            Assert.Equal(New Date(1999, 7, 4), CDate(edit.Value))
+            type("13452020")
+            Assert.Equal("12/02/0", edit.Text)
+        End Using
+    End Sub
+
 End Class

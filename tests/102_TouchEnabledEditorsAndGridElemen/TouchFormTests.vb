@@ -110,6 +110,22 @@ Public Class TouchFormTests
     End Sub
 
     <Fact>
+    Public Sub AddButtons_TakeTheirOwnRoomBesideTheNumericEditorsTextAndSpinButtons()
+        Using form As New TouchForm()
+            form.Show()
+            Toggle(form, "ultraCheckEditor_AddButtonRightLeft")
+            Dim numeric = Find(Of UltraNumericEditor)(form, "ultraNumericEditor")
+            Dim text = numeric.Controls.OfType(Of TextBox)().Single()
+            ' The left button, the right one and the spin buttons, from left to right.
+            Dim others = numeric.Controls.Cast(Of Control)().Where(Function(c) c IsNot text).OrderBy(Function(c) c.Left).ToList()
+            Assert.Equal(3, others.Count)
+            Assert.Equal(others(0).Right, text.Left)
+            Assert.Equal(text.Right, others(1).Left)
+            Assert.Equal(others(1).Right, others(2).Left)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AddSpinButtons_FlipsTheSpinButtonStyles()
         Using form As New TouchForm()
             form.Show()

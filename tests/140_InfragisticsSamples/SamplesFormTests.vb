@@ -124,6 +124,19 @@ Public Class SamplesFormTests
     End Sub
 
     <Fact>
+    Public Sub MaxZoomBelowAPanelsZoom_BringsItDown_SoItsTabOpens()
+        Run(Sub(form)
+                Member(Of UltraTrackBar)(form, "utbZoomFactor").Value = 112
+                Dim main = Member(Of UltraTabControl)(form, "utcMain")
+                main.SelectedTab = main.Tabs("UltraTree")
+                Assert.False(Validate(form, 100))
+                main.SelectedTab = main.Tabs("UltraGrid")
+                Assert.Equal(1.0F, Panel(form, "uzpGrid").ZoomFactor)
+                Assert.Equal(100, Member(Of UltraTrackBar)(form, "utbZoomFactor").Value)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MaxZoomBelowHundred_IsRefusedWithAMessage()
         Run(Sub(form)
                 ' The refusal shows a message box; a timer closes it so the test goes on.

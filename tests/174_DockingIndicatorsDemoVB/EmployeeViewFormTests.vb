@@ -36,13 +36,13 @@ Public Class EmployeeViewFormTests
     Public Sub Load_FillsTheBarTheTreesAndShowsTheFirstEmployee()
         Run(Sub(form)
                 Dim bar = Find(Of UltraExplorerBar)(form, "ultraExplorerBar1")
-                Assert.Equal(New String() {"Peter Novak", "Anna Kowalski", "James Whitfield", "Samuel Adeyemi"}, bar.Groups("ENGINEER").Items.Select(Function(i) i.Text))
+                Assert.Equal(New String() {"Anna Kowalski", "James Whitfield", "Peter Novak", "Samuel Adeyemi"}, bar.Groups("ENGINEER").Items.Select(Function(i) i.Text))
                 Dim hierarchy = Find(Of UltraTree)(form, "ultraTreeHierarchy")
                 Assert.Equal("Laura Bennett", hierarchy.Nodes.Single().Text)
                 ' Peter Novak (6) reports to Daniel Okafor (4), who reports to Martin Hale (2).
                 Assert.Equal("Daniel Okafor", hierarchy.GetNodeByKey("6").Parent.Text)
                 Assert.Equal("Martin Hale", hierarchy.GetNodeByKey("4").Parent.Text)
-                Assert.Equal("Laura Bennett", GridName(form))
+                Assert.Equal("Samuel Adeyemi", GridName(form))
             End Sub)
     End Sub
 
@@ -52,6 +52,15 @@ Public Class EmployeeViewFormTests
                 Dim list = Find(Of UltraTree)(form, "ultraTreeList")
                 Assert.Equal("Novak, Peter", list.GetNodeByKey("6").Text)
                 Assert.Equal(12, list.Nodes.Count)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ListTree_ReadsInSurnameOrder()
+        Run(Sub(form)
+                Dim list = Find(Of UltraTree)(form, "ultraTreeList")
+                Assert.Equal(New String() {"Adeyemi, Samuel", "Bennett, Laura", "Fitzgerald, Nora"}, list.Nodes.Take(3).Select(Function(n) n.Text))
+                Assert.Equal("Whitfield, James", list.Nodes(11).Text)
             End Sub)
     End Sub
 

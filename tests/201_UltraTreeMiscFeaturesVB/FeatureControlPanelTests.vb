@@ -70,6 +70,18 @@ Public Class FeatureControlPanelTests
     End Sub
 
     <Fact>
+    Public Sub CtrlCThenCtrlV_CopiesTheSelectedNodeUnderTheActiveNode()
+        Tree.ActiveNode = Tree.Nodes(2)
+        Tree.Nodes(2).Selected = True
+        Dim keyDown As MethodInfo = GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic)
+        keyDown.Invoke(Tree, New Object() {New KeyEventArgs(Keys.Control Or Keys.C)})
+        Tree.ActiveNode = Tree.Nodes(1)
+        keyDown.Invoke(Tree, New Object() {New KeyEventArgs(Keys.Control Or Keys.V)})
+        Assert.Equal(10, Tree.Nodes.Count)
+        Assert.Equal(Tree.Nodes(2).Text, Tree.Nodes(1).Nodes(10).Text)
+    End Sub
+
+    <Fact>
     Public Sub SpacingAndMultilinePanels_SetControlLevelOverride_AndResetRestoresDefault()
         UsePanel(NewFeatureType.InterNodeSpacing,
                  Sub(panel)

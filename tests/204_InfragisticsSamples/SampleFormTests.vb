@@ -44,6 +44,25 @@ Public Class SampleFormTests
     End Sub
 
     <Fact>
+    Public Sub ExtendedCheck_BackOnAfterTypedText_ShowsTheExtendedListsText()
+        Dim form As New SampleForm()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim combo = Find(Of UltraComboEditor)(form, "cboData")
+            Dim extended = Find(Of UltraCheckEditor)(form, "chkExtended")
+            extended.Checked = False
+            ' The user clicks into the combo and types.
+            GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(combo, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+            combo.Text = "ABC"
+            extended.Checked = True
+            Assert.Equal("Code 39", combo.Text)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ChecksumCheck_SetsChecksumGeneration()
         Dim form As New SampleForm()
         Try

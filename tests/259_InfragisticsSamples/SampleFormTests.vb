@@ -138,4 +138,20 @@ Public Class SampleFormTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub PickingAFont_DrawsItsLabelAgainAtOnce()
+        Dim form As New SampleForm()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim label = Find(Of UltraLabel)(form, "lblFontNameEditor")
+            Dim drawnIn As String = Nothing
+            AddHandler label.Invalidated, Sub(s, e) drawnIn = label.Appearance.FontData.Name
+            Find(Of UltraFontNameEditor)(form, "ultraFontNameEditor").Value = "DejaVu Serif"
+            Assert.Equal("DejaVu Serif", drawnIn)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -59,6 +59,23 @@ Public Class GroupBoxFormsTests
     End Sub
 
     <Fact>
+    Public Sub AddingChildren_CollapseThenExpand_ShowsTheClickMeButtonAgain()
+        Dim form As New AddingChildrenForm()
+        Try
+            form.Show()
+            Dim box As UltraExpandableGroupBox = form.ultraExpandableGroupBox1
+            Dim size As Size = box.Size
+            box.Expanded = False
+            box.Expanded = True
+            Assert.Equal(size, box.Size)
+            Dim button As UltraButton = box.Panel.Controls.OfType(Of UltraButton)().Single()
+            Assert.True(box.Panel.ClientRectangle.Contains(button.Bounds))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FindDialog_Load_LeavesBothGroupsExpanded_AtTheirFullHeight()
         Dim dialog As New FindDialog()
         Try

@@ -64,4 +64,36 @@ Public Class CalendarMdiChildTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub MonthStrip_NumbersTheWeekHoldingJanuaryFirstAsWeekOne()
+        Dim form As New CalendarMdiChild()
+        Try
+            form.Show()
+            Dim months = Member(Of UltraMonthViewMulti)(form, "ultraMonthViewMulti1")
+            ' Scrolls the strip (a wheel notch a month) until January is its first month.
+            Dim onWheel = GetType(Control).GetMethod("OnMouseWheel", BindingFlags.NonPublic Or BindingFlags.Instance)
+            For i As Integer = 1 To (13 - DateTime.Today.Month) Mod 12
+                onWheel.Invoke(months, New Object() {New MouseEventArgs(MouseButtons.None, 0, 0, 0, -120)})
+            Next
+            Dim january As Date = New Date(DateTime.Today.Year + If(DateTime.Today.Month = 1, 0, 1), 1, 1)
+            Dim numbers As New Dictionary(Of Date, String)
+            Dim pending As New Stack(Of Infragistics.Win.UIElement)
+            months.UIElement.VerifyChildElements()
+            pending.Push(months.UIElement)
+            While pending.Count > 0
+                Dim element = pending.Pop()
+                Dim week = TryCast(element, Infragistics.Win.UltraWinSchedule.MonthViewMulti.WeekUIElement)
+                If week IsNot Nothing Then numbers(week.Week.FirstDate) = CType(week.ChildElements(0), Infragistics.Win.TextUIElement).Text
+                For Each child As Infragistics.Win.UIElement In element.ChildElements
+                    pending.Push(child)
+                Next
+            End While
+            Dim firstRow = numbers.Keys.Where(Function(d) d <= january AndAlso january < d.AddDays(7)).Single()
+            Assert.Equal("1", numbers(firstRow))
+            Assert.Equal("2", numbers(firstRow.AddDays(7)))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

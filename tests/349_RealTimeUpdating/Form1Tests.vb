@@ -99,6 +99,21 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub NewRaceButton_ResetsTheComputedColumnsAndSpeeds()
+        form.cmdStartStopRace.PerformClick()
+        Tick()
+        Tick()
+        form.cmdStartStopRace.PerformClick()
+        form.cmdNewRace.PerformClick()
+        For i As Integer = 0 To form.ultraGrid1.Rows.Count - 1
+            Assert.Equal(500.0, Cell(i, "MilesRemaining"))
+            Assert.Equal(Cell(i, "FuelCapacity"), Cell(i, "FuelRemaining"))
+        Next
+        Assert.Equal("0", form.lblHiSpeed.Text)
+        Assert.Equal("0", form.lblAverageSpeed.Text)
+    End Sub
+
+    <Fact>
     Public Sub CarsAccelerate_ButNeverPassTheirMaximumSpeed()
         form.CarStatsGeneratorInstance.Start()
         form.CarStatsGeneratorInstance.Stop()

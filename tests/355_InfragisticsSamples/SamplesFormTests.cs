@@ -54,6 +54,16 @@ public class SamplesFormTests : IDisposable
     }
 
     [Fact]
+    public void TrackBar_RepaintsTheTreeWithTheNewEditableValue()
+    {
+        string painted = null;
+        Tree.Paint += (sender, e) => painted = Tree.Nodes["Editable"].Text;
+        Field<UltraTrackBar>("ultraTrackBar1").Value = 26;
+        Application.DoEvents();
+        Assert.Equal("Editable2.6", painted);
+    }
+
+    [Fact]
     public void UncheckingANode_RemovesItsOverlay_CheckingAddsItBack()
     {
         ValueOverlay mean = Field<ValueOverlay>("meanValueOverlay");

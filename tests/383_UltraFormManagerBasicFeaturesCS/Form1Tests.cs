@@ -123,5 +123,23 @@ namespace UltraFormManagerBasicFeatures_CS.Tests
             this.Member<UltraComboEditor>("cmbFrmDisplayStyle").SelectedIndex = 1;
             Assert.NotEqual(styled, Pixels(caption));
         }
+
+        [Fact]
+        public void AppearanceGrids_ColourTheActiveCaptionAndCloseButton_AtOnce()
+        {
+            UltraFormDockArea caption = this.Member<UltraFormDockArea>("_Form1_UltraFormManager_Dock_Area_Top");
+            int painted = 0;
+            caption.Paint += (sender, e) => painted++;
+            this.Member<UltraComboEditor>("cmbCaptionAreaApp").SelectedIndex = 1;
+            PropertyGrid grid = this.Member<PropertyGrid>("pgCaptionAreaApp");
+            grid.Focus();
+            ((Infragistics.Win.Appearance)grid.SelectedObject).BackColor = System.Drawing.Color.Yellow;
+            ((Infragistics.Win.Appearance)this.Member<PropertyGrid>("pgCaptionBtnApp").SelectedObject).BackColor = System.Drawing.Color.Lime;
+            Application.DoEvents();
+            Assert.True(painted > 0);
+            int[] pixels = Pixels(caption);
+            Assert.Contains(System.Drawing.Color.Yellow.ToArgb(), pixels);
+            Assert.Contains(System.Drawing.Color.Lime.ToArgb(), pixels);
+        }
     }
 }

@@ -93,4 +93,25 @@ public class Form1Tests
         }
         finally { form.Close(); }
     }
+
+    [Fact]
+    public void ScrollBarLook_DrawsThePanelsScrollBar()
+    {
+        var form = new Form1();
+        try
+        {
+            form.Show();
+            var panel = Find<UltraPanel>(form, "ultraPanel1");
+            Find<UltraComboEditor>(form, "uceViewStyle").Value = ScrollBarViewStyle.Office2007;
+            Find<UltraColorPicker>(form, "ucpThumbBackColor").Color = Color.Red;
+            Application.DoEvents();
+            var bar = (ScrollBar)typeof(ScrollableControl).GetField("vscrollbar", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).GetValue(panel.ClientArea);
+            using (var bitmap = new Bitmap(bar.Width, bar.Height))
+            {
+                bar.DrawToBitmap(bitmap, new Rectangle(Point.Empty, bar.Size));
+                Assert.Equal(Color.Red.ToArgb(), bitmap.GetPixel(bar.Width / 2, bar.Width + 10).ToArgb());
+            }
+        }
+        finally { form.Close(); }
+    }
 }

@@ -77,6 +77,20 @@ public class FeatureControlPanelTests : IDisposable
     }
 
     [Fact]
+    public void CtrlXThenCtrlV_MovesTheSelectedNodeUnderTheActiveNode()
+    {
+        UltraTreeNode moved = Tree.Nodes[2];
+        Tree.ActiveNode = moved;
+        moved.Selected = true;
+        MethodInfo keyDown = typeof(Control).GetMethod("OnKeyDown", BindingFlags.Instance | BindingFlags.NonPublic);
+        keyDown.Invoke(Tree, new object[] { new KeyEventArgs(Keys.Control | Keys.X) });
+        Tree.ActiveNode = Tree.Nodes[1];
+        keyDown.Invoke(Tree, new object[] { new KeyEventArgs(Keys.Control | Keys.V) });
+        Assert.Equal(9, Tree.Nodes.Count);
+        Assert.Same(moved, Tree.Nodes[1].Nodes[10]);
+    }
+
+    [Fact]
     public void SpacingAndMultilinePanels_SetControlLevelOverride_AndResetRestoresDefault()
     {
         UsePanel(NewFeatureType.InterNodeSpacing, panel =>

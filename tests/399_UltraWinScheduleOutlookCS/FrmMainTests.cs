@@ -113,6 +113,22 @@ namespace UltraWinSchedule_Outlook_CS.Tests
         }
 
         [Fact]
+        public void DayView_ShowsTheAlternateSelectedDaysAfterNextDayAndWorkWeek()
+        {
+            WithForm(form =>
+            {
+                UltraDayView dayView = Get<UltraDayView>(form, "ultraDayView1");
+
+                ClickNavigator(form, "btnRight");
+                Assert.Equal(new[] { DateTime.Today.AddDays(1) }, dayView.VisibleDays.Cast<VisibleDay>().Select(d => d.Date));
+
+                ClickTool(form, "WorkWeek");
+                DateTime monday = Info(form).AlternateSelectedDateRanges[0].StartDate;
+                Assert.Equal(Enumerable.Range(0, 5).Select(i => monday.AddDays(i)), dayView.VisibleDays.Cast<VisibleDay>().Select(d => d.Date));
+            });
+        }
+
+        [Fact]
         public void MonthButton_SelectsTheMonthAndSizesTheMonthView()
         {
             WithForm(form =>

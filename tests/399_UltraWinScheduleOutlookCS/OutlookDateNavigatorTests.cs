@@ -180,9 +180,11 @@ namespace UltraWinSchedule_Outlook_CS.Tests
                 form.Controls.Add(this.pane);
                 form.Show();
                 OutlookDateNavigator navigator = this.NavigatorControl;
-                this.Ranges.Add(DateTime.Today.AddDays(-40));
+                DateTime earlier = DateTime.Today.AddDays(-40);
+                this.Ranges.Add(earlier);
+                // The pane scrolls the navigator to the range's month; a day of that month is clicked.
                 Infragistics.Win.UltraWinSchedule.MonthViewMulti.DayUIElement element =
-                    (Infragistics.Win.UltraWinSchedule.MonthViewMulti.DayUIElement)navigator.UIElement.GetDescendant(typeof(Infragistics.Win.UltraWinSchedule.MonthViewMulti.DayUIElement), navigator.CalendarInfo.GetDay(new DateTime(DateTime.Today.Year, DateTime.Today.Month, 10), true));
+                    (Infragistics.Win.UltraWinSchedule.MonthViewMulti.DayUIElement)navigator.UIElement.GetDescendant(typeof(Infragistics.Win.UltraWinSchedule.MonthViewMulti.DayUIElement), navigator.CalendarInfo.GetDay(new DateTime(earlier.Year, earlier.Month, 10), true));
                 Point point = new Point(element.Rect.X + 2, element.Rect.Y + 2);
                 MouseEventArgs args = new MouseEventArgs(MouseButtons.Left, 1, point.X, point.Y, 0);
 

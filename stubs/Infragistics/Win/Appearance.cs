@@ -7,9 +7,11 @@ namespace Infragistics.Win
     {
         public Appearance()
         {
+            this.fontData.Owner = this;
         }
 
         public Appearance(string key)
+            : this()
         {
             this.Key = key;
         }
@@ -80,6 +82,7 @@ namespace Infragistics.Win
         {
             Appearance copy = (Appearance)this.MemberwiseClone();
             copy.fontData = this.fontData.Copy();
+            copy.fontData.Owner = copy;
             return copy;
         }
         public GradientAlignment BackGradientAlignment { get; set; }

@@ -3,7 +3,17 @@ namespace Infragistics.Win
 {
 	public class FontData
 	{
-		public string Name { get; set; }
+		private string name;
+
+		/// <summary>The font's name; a change draws the owning appearance's control again.</summary>
+		public string Name
+		{
+			get { return this.name; }
+			set { if (this.name == value) return; this.name = value; if (this.Owner != null) this.Owner.OnChanged(); }
+		}
+
+		/// <summary>The appearance these settings belong to, if any.</summary>
+		internal AppearanceBase Owner;
 		public float SizeInPoints { get; set; }
 		public string BoldAsString { get; set; }
 		public string ItalicAsString { get; set; }

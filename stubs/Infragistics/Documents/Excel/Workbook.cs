@@ -346,7 +346,11 @@ namespace Infragistics.Documents.Excel
 					xlTable.AutoFilter.Column(i + 1).Between(new DateTime(DateTime.Today.Year, 1, 1), DateTime.Today);
 			}
 			if (sorts.Count > 0)
+			{
 				xlTable.Sort(string.Join(", ", sorts));
+				// The sort moves the cells' values but not the rows' hidden flags: the filters hide the sorted rows again.
+				xlTable.AutoFilter.Reapply();
+			}
 		}
 
 		/// <summary>Hands a validation rule to ClosedXML: its kind, operator and constraints, and its messages.</summary>

@@ -20,6 +20,14 @@ namespace Infragistics.Win.Misc
 
 		public Size ExpandedSize { get; set; }
 
+		/// <summary>A size given to the expanded box is the size it expands back to.</summary>
+		protected override void OnSizeChanged(EventArgs e)
+		{
+			base.OnSizeChanged(e);
+			if (this.expanded)
+				this.ExpandedSize = this.Size;
+		}
+
 		private bool expanded = true;
 
 		/// <summary>Whether the box shows its content; a change raises ExpandedStateChanged. A change after initialization shrinks the box to its header or grows it back.</summary>

@@ -81,7 +81,24 @@ namespace Infragistics.Win.Misc
         public new UIElementBorderStyle BorderStyle { get; set; }
         public bool UseAppStyling { get; set; } = true;
         public DefaultableBoolean UseOsThemes { get; set; }
-        public Infragistics.Win.UltraWinScrollBar.ScrollBarLook ScrollBarLook { get; set; } = new Infragistics.Win.UltraWinScrollBar.ScrollBarLook();
+        private Infragistics.Win.UltraWinScrollBar.ScrollBarLook scrollBarLook;
+
+        /// <summary>The look of the client area's scroll bars; they draw again as it changes.</summary>
+        public Infragistics.Win.UltraWinScrollBar.ScrollBarLook ScrollBarLook
+        {
+            get
+            {
+                if (this.scrollBarLook == null)
+                    this.ScrollBarLook = new Infragistics.Win.UltraWinScrollBar.ScrollBarLook();
+                return this.scrollBarLook;
+            }
+            set
+            {
+                this.scrollBarLook = value ?? new Infragistics.Win.UltraWinScrollBar.ScrollBarLook();
+                this.scrollBarLook.Changed += (sender, e) => this.ClientArea.InvalidateScrollBars();
+                this.ClientArea.InvalidateScrollBars();
+            }
+        }
 
         /// <summary>The border style set (the stand-in resolves no default of its own).</summary>
         public UIElementBorderStyle BorderStyleResolved

@@ -24,7 +24,19 @@ namespace Infragistics.Win.Misc
 			}
 		}
 
-		public float MaxZoomFactor { get; set; }
+		/// <summary>The largest zoom; a lower maximum brings a larger ZoomFactor down to it.</summary>
+		public float MaxZoomFactor
+		{
+			get { return this.maxZoomFactor; }
+			set
+			{
+				this.maxZoomFactor = value;
+				if (this.zoomFactor > value)
+					this.ZoomFactor = value;
+			}
+		}
+		private float maxZoomFactor;
+
 		public bool AllowZoomingWithMouseWheel { get; set; }
 		public bool AllowPanningWithMouse { get; set; }
 	}

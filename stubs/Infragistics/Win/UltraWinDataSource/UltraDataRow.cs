@@ -59,9 +59,12 @@ namespace Infragistics.Win.UltraWinDataSource
 			set
 			{
 				UltraDataColumn column = this.ParentCollection == null || this.ParentCollection.Band == null ? null : this.Band.Columns.Find(columnKey);
-				if (column == null || !object.Equals(this.GetCellValue(column), value))
+				bool changed = column == null || !object.Equals(this.GetCellValue(column), value);
+				if (changed)
 					Infragistics.Win.UltraWinGrid.UltraGridRow.FilterInputVersion++;
 				this.values[columnKey] = value;
+				if (changed && column != null)
+					this.ParentCollection.NotifyItemChanged(this);
 			}
 		}
 
@@ -70,10 +73,14 @@ namespace Infragistics.Win.UltraWinDataSource
 			get { return this.GetCellValue(column); }
 			set
 			{
-				// A changed value has the grids' filters read it again.
-				if (this.ParentCollection == null || this.ParentCollection.Band == null || !object.Equals(this.GetCellValue(column), value))
+				// A changed value has the grids' filters read it again, and the bound lists (a grid, its calc manager's formulas) are told of it.
+				bool bound = this.ParentCollection != null && this.ParentCollection.Band != null;
+				bool changed = !bound || !object.Equals(this.GetCellValue(column), value);
+				if (changed)
 					Infragistics.Win.UltraWinGrid.UltraGridRow.FilterInputVersion++;
 				this.values[column.Key] = value;
+				if (changed && bound)
+					this.ParentCollection.NotifyItemChanged(this);
 			}
 		}
 

@@ -66,6 +66,14 @@ namespace Infragistics.Win.UltraWinDataSource
 				this.listChanged(this, new ListChangedEventArgs(ListChangedType.Reset, -1));
 		}
 
+		/// <summary>Tells the bound lists that a value of the row changed (not for a row that is being added).</summary>
+		internal void NotifyItemChanged(UltraDataRow row)
+		{
+			int index = this.IndexOf(row);
+			if (this.listChanged != null && index >= 0)
+				this.listChanged(this, new ListChangedEventArgs(ListChangedType.ItemChanged, index));
+		}
+
 		public void SetCount(int count)
 		{
 			this.SetCount(count, false);

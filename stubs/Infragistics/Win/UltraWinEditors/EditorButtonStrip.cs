@@ -74,6 +74,8 @@ namespace Infragistics.Win.UltraWinEditors
 			strip.RightTaken = x;
 			if (strip.Owner is TextBoxBase)
 				KeepTextBetween(strip, (TextBoxBase)strip.Owner);
+			else if (strip.Owner is UpDownBase)
+				KeepTextBetween((UpDownBase)strip.Owner);
 			else
 				KeepTextBetween(strip);
 			strip.Owner.Invalidate();
@@ -144,6 +146,21 @@ namespace Infragistics.Win.UltraWinEditors
 					}) });
 			}
 			strip.Keep();
+		}
+
+		/// <summary>
+		/// An up-down box (Mono's docks its spin buttons right and its text box to fill) lays its docked children out from its last
+		/// one to its first: its text box first in the list is laid out last, so it fills the room that its spin buttons and its
+		/// editor buttons (docked too) leave.
+		/// </summary>
+		private static void KeepTextBetween(UpDownBase owner)
+		{
+			foreach (Control child in owner.Controls)
+				if (child is TextBoxBase)
+				{
+					owner.Controls.SetChildIndex(child, 0);
+					return;
+				}
 		}
 
 		/// <summary>Adds the button's controls at the offset from the owner's left (or right) edge; returns the width taken.</summary>
@@ -223,6 +240,8 @@ namespace Infragistics.Win.UltraWinEditors
 			int x = fromRight ? owner.ClientSize.Width - strip.RightReserve - offset - width : offset;
 			control.Bounds = new Rectangle(x, 0, width, owner.ClientSize.Height);
 			control.Anchor = AnchorStyles.Top | AnchorStyles.Bottom | (fromRight ? AnchorStyles.Right : AnchorStyles.Left);
+			if (owner is UpDownBase)
+				control.Dock = fromRight ? DockStyle.Right : DockStyle.Left;
 			owner.Controls.Add(control);
 			strip.Controls.Add(control);
 			control.BringToFront();

@@ -46,23 +46,27 @@ namespace Infragistics.Win.UltraWinEditors
 					Bounds = new System.Drawing.Rectangle(owner.ClientSize.Width - rightReserve - width, 0, width, owner.ClientSize.Height),
 					Anchor = AnchorStyles.Top | AnchorStyles.Bottom | AnchorStyles.Right
 				});
-			KeepTextRightOf(owner, shown && onLeft ? width : 0);
+			KeepTextBetween(owner, shown && onLeft ? width : 0, shown && !onLeft ? width : 0);
 		}
 
 		private const System.Reflection.BindingFlags Inner = System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic;
 		private static readonly System.Runtime.CompilerServices.ConditionalWeakTable<Control, object> NaturalMargin = new System.Runtime.CompilerServices.ConditionalWeakTable<Control, object>();
+		private static readonly System.Runtime.CompilerServices.ConditionalWeakTable<Control, object> NaturalRightMargin = new System.Runtime.CompilerServices.ConditionalWeakTable<Control, object>();
 
-		/// <summary>A text box's text starts right of the buttons on its left (Mono's text box keeps its left margin in its document).</summary>
-		private static void KeepTextRightOf(Control owner, int width)
+		/// <summary>A text box's text starts right of the buttons on its left and ends left of those on its right (Mono's text box keeps its margins in its document).</summary>
+		private static void KeepTextBetween(Control owner, int leftWidth, int rightWidth)
 		{
 			TextBoxBase box = owner as TextBoxBase;
 			object document = box == null ? null : typeof(TextBoxBase).GetField("document", Inner)?.GetValue(box);
 			System.Reflection.FieldInfo margin = document?.GetType().GetField("left_margin", Inner);
+			System.Reflection.FieldInfo rightMargin = document?.GetType().GetField("right_margin", Inner);
 			System.Reflection.MethodInfo measure = typeof(TextBoxBase).GetMethod("CalculateDocument", Inner, null, Type.EmptyTypes, null);
-			if (margin == null || measure == null)
+			if (margin == null || rightMargin == null || measure == null)
 				return;
 			int natural = (int)NaturalMargin.GetValue(owner, o => margin.GetValue(document));
-			margin.SetValue(document, natural + width);
+			int naturalRight = (int)NaturalRightMargin.GetValue(owner, o => rightMargin.GetValue(document));
+			margin.SetValue(document, natural + leftWidth);
+			rightMargin.SetValue(document, naturalRight + rightWidth);
 			measure.Invoke(box, null);
 			box.Invalidate();
 		}

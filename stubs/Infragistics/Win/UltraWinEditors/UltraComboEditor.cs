@@ -432,6 +432,8 @@ namespace Infragistics.Win.UltraWinEditors
 						this.items.Add(Member(element, this.ValueMember, fields), text == null ? string.Empty : text.ToString());
 					}
 				this.Select(-1);
+				// Mono matches a text set later against its own list, so that list takes the new items now.
+				this.SyncList();
 			}
 		}
 

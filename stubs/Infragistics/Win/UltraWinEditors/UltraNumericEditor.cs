@@ -18,7 +18,8 @@ namespace Infragistics.Win.UltraWinEditors
 		}
 
 		private decimal minValue;
-		private decimal maxValue = 100;
+		// No limit above until MaxValue is set.
+		private decimal maxValue = decimal.MaxValue;
 		private NumericType numericType;
 
 		public string FormatString { get; set; }

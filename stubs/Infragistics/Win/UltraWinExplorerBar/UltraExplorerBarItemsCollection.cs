@@ -8,9 +8,19 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		/// <summary>The group whose items these are.</summary>
 		internal UltraExplorerBarGroup Group { get; set; }
 
+		/// <summary>Where the group's ItemSort (else the bar's) sorts its items by text, an item goes to its place in the order, after its equals.</summary>
 		protected override void InsertItem(int index, UltraExplorerBarItem item)
 		{
 			item.Group = this.Group;
+			ItemSortType sort = this.Group == null ? ItemSortType.Default : this.Group.Settings.ItemSort;
+			if (sort == ItemSortType.Default && this.Group != null && this.Group.Bar != null)
+				sort = this.Group.Bar.GroupSettings.ItemSort;
+			if (sort == ItemSortType.Ascending || sort == ItemSortType.Descending)
+			{
+				index = 0;
+				while (index < this.Count && string.Compare(this[index].Text, item.Text, System.StringComparison.CurrentCulture) * (sort == ItemSortType.Descending ? -1 : 1) <= 0)
+					index++;
+			}
 			base.InsertItem(index, item);
 			this.OnItemsChanged();
 		}

@@ -10,6 +10,17 @@ namespace Infragistics.Win.UltraWinForm
         public FormStyleSettings(UltraFormManager owner)
         {
             this.owner = owner;
+            CaptionButtonsAppearances buttons = this.CaptionButtonsAppearances;
+            foreach (CaptionButtonAppearances button in new[] { buttons.CloseButtonAppearances, buttons.MaximizeButtonAppearances, buttons.MinimizeButtonAppearances, buttons.RestoreButtonAppearances, buttons.DefaultButtonAppearances })
+                button.Changed += (sender, e) => owner.RedrawDockAreas();
+        }
+
+        /// <summary>A change of the appearance's colours draws the dock areas again.</summary>
+        private Appearance Hooked(Appearance appearance)
+        {
+            if (appearance != null)
+                appearance.Changed += (sender, e) => owner.RedrawDockAreas();
+            return appearance;
         }
 
         private FormDisplayStyle formDisplayStyle;
@@ -26,26 +37,26 @@ namespace Infragistics.Win.UltraWinForm
         private Appearance captionAreaActiveAppearance;
         private Appearance formBorderAppearance;
 
-        /// <summary>The appearances of the caption area and border, made on first use.</summary>
+        /// <summary>The appearances of the caption area (while the form is active, the active one's colours go over it) and border, made on first use; the dock areas draw again as they change.</summary>
         public Appearance CaptionAreaAppearance
         {
-            get { return captionAreaAppearance ?? (captionAreaAppearance = new Appearance()); }
-            set { captionAreaAppearance = value; }
+            get { return captionAreaAppearance ?? (captionAreaAppearance = Hooked(new Appearance())); }
+            set { captionAreaAppearance = Hooked(value); }
         }
 
         public Appearance CaptionAreaActiveAppearance
         {
-            get { return captionAreaActiveAppearance ?? (captionAreaActiveAppearance = new Appearance()); }
-            set { captionAreaActiveAppearance = value; }
+            get { return captionAreaActiveAppearance ?? (captionAreaActiveAppearance = Hooked(new Appearance())); }
+            set { captionAreaActiveAppearance = Hooked(value); }
         }
 
         public Appearance FormBorderAppearance
         {
-            get { return formBorderAppearance ?? (formBorderAppearance = new Appearance()); }
-            set { formBorderAppearance = value; }
+            get { return formBorderAppearance ?? (formBorderAppearance = Hooked(new Appearance())); }
+            set { formBorderAppearance = Hooked(value); }
         }
 
-        /// <summary>The appearances of the caption's buttons.</summary>
+        /// <summary>The appearances of the caption's buttons; the dock areas draw again as they change.</summary>
         public CaptionButtonsAppearances CaptionButtonsAppearances { get; } = new CaptionButtonsAppearances();
 
         /// <summary>The colours of the caption and border (StyleLook); the dock areas draw again.</summary>

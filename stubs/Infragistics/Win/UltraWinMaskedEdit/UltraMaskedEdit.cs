@@ -117,7 +117,7 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 				try
 				{
 					string dateFormat = value is DateTime ? DateMask.ToFormat(this.InputMask) : null;
-					this.Text = dateFormat != null ? ((DateTime)value).ToString(dateFormat) : value is DateTime && this.EditAs == EditAsType.Time ? ((DateTime)value).ToLongTimeString() : Convert.ToString(value);
+					this.Text = dateFormat != null ? ((DateTime)value).ToString(dateFormat) : value is DateTime && this.EditAs == EditAsType.Time ? ((DateTime)value).ToLongTimeString() : this.Masked(value);
 				}
 				finally
 				{
@@ -193,6 +193,131 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 				return false;
 			}
 			return true;
+		}
+
+		/// <summary>
+		/// The places of the InputMask, one a character of the text: a literal as a backslash and the character; an input place as its mask
+		/// character: # 9 n (a digit), A a (a letter or digit), ? (a letter), &amp; C (any character), or for a date mask the date format's
+		/// M d y h H m s t. A date mask's / and : are the culture's separators; {LOC} and the like take no place.
+		/// </summary>
+		private System.Collections.Generic.List<string> MaskPlaces()
+		{
+			System.Collections.Generic.List<string> places = new System.Collections.Generic.List<string>();
+			string format = DateMask.ToFormat(this.InputMask);
+			string mask = format ?? this.InputMask ?? string.Empty;
+			System.Globalization.DateTimeFormatInfo culture = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat;
+			for (int i = 0; i < mask.Length; i++)
+			{
+				char c = mask[i];
+				string separator = format != null && c == '/' ? culture.DateSeparator : format != null && c == ':' ? culture.TimeSeparator : null;
+				if (c == '\\' && i + 1 < mask.Length)
+					places.Add("\\" + mask[++i]);
+				else if (c == '{' && mask.IndexOf('}', i) > 0)
+					i = mask.IndexOf('}', i);
+				else if ((format != null ? "MdyhHmst" : "#9nAa?&C").IndexOf(c) >= 0)
+					places.Add(c.ToString());
+				else if (separator != null)
+					foreach (char literal in separator)
+						places.Add("\\" + literal);
+				else
+					places.Add("\\" + c);
+			}
+			return places;
+		}
+
+		/// <summary>
+		/// Puts the character into the mask's next input place after the head (the text before it), the literals before that place
+		/// going in first, and takes as many characters off the tail (the text after it), so the tail keeps its places; at the end of the
+		/// text the literals after the place follow. False, leaving both, where the place doesn't take the character or the mask is full.
+		/// A date part takes only digits that can still make a day, month, hour, minute or second; the prompt character goes in any place.
+		/// </summary>
+		private bool Fill(System.Collections.Generic.List<string> places, ref string head, ref string tail, char c)
+		{
+			// In a number's places (n), the literal typed after them (as the decimal point) moves the digits typed there right, up to it.
+			int point = places.IndexOf("\\" + c, head.Length);
+			if (point > 0 && c != this.Prompt && places[point - 1] == "n" && places.GetRange(head.Length, point - head.Length).TrueForAll(p => p == "n"))
+			{
+				int start = point - 1;
+				while (start > 0 && places[start - 1] == "n")
+					start--;
+				string moved = head.Substring(0, start) + head.Substring(start).PadLeft(point - start, this.Prompt) + c;
+				tail = tail.Length > moved.Length - head.Length ? tail.Substring(moved.Length - head.Length) : string.Empty;
+				head = moved;
+				return true;
+			}
+			int at = head.Length;
+			string literals = string.Empty;
+			while (at < places.Count && places[at][0] == '\\')
+				literals += places[at++][1];
+			if (at >= places.Count)
+				return false;
+			int first = at, last = at;
+			while (first > 0 && places[first - 1] == places[at])
+				first--;
+			while (last + 1 < places.Count && places[last + 1] == places[at])
+				last++;
+			string part = (head + literals).Substring(first) + c;
+			int max = "Mh".Contains(places[at]) ? 12 : places[at] == "d" ? 31 : places[at] == "H" ? 23 : "ms".Contains(places[at]) ? 59 : -1;
+			int number;
+			bool takes = c == this.Prompt
+				|| (max >= 0 ? char.IsDigit(c) && int.TryParse(part.PadRight(last - first + 1, '0'), out number) && number <= max && (at < last || number >= ("Mdh".Contains(places[at]) ? 1 : 0))
+				: "#9ny".Contains(places[at]) ? char.IsDigit(c) : places[at] == "t" ? (at == first ? "AaPp" : "Mm").IndexOf(c) >= 0
+				: "Aa".Contains(places[at]) ? char.IsLetterOrDigit(c) : places[at] == "?" ? char.IsLetter(c) : true);
+			if (!takes)
+				return false;
+			head += literals + c;
+			tail = tail.Length > literals.Length + 1 ? tail.Substring(literals.Length + 1) : string.Empty;
+			for (at = head.Length; tail.Length == 0 && at < places.Count && places[at][0] == '\\'; at++)
+				head += places[at][1];
+			return true;
+		}
+
+		/// <summary>The prompt character (an underscore while none is set).</summary>
+		private char Prompt
+		{
+			get { return this.PromptChar == '\0' ? '_' : this.PromptChar; }
+		}
+
+		/// <summary>
+		/// The value's text put into the mask's places as if typed (a number's whole part to the right of the mask's first digit places,
+		/// the prompt before it), the places left over showing the prompt.
+		/// </summary>
+		private string Masked(object value)
+		{
+			string text = Convert.ToString(value);
+			System.Collections.Generic.List<string> places = this.MaskPlaces();
+			if (places.Count == 0)
+				return text;
+			int digits = 0;
+			while (digits < places.Count && "#9n".Contains(places[digits]))
+				digits++;
+			if (value != null && !(value is string) && value is IConvertible)
+				text = new string(this.Prompt, Math.Max(0, digits - (text.IndexOf('.') < 0 ? text.Length : text.IndexOf('.')))) + text;
+			string head = string.Empty, tail = string.Empty;
+			foreach (char c in text)
+				this.Fill(places, ref head, ref tail, c);
+			while (head.Length < places.Count)
+				if (!this.Fill(places, ref head, ref tail, this.Prompt))
+					break;
+			return head;
+		}
+
+		/// <summary>A typed character goes into the mask (see Fill) in place of the selection; one that the mask doesn't take is refused.</summary>
+		protected override void OnKeyPress(KeyPressEventArgs e)
+		{
+			base.OnKeyPress(e);
+			System.Collections.Generic.List<string> places = this.MaskPlaces();
+			if (e.Handled || places.Count == 0 || char.IsControl(e.KeyChar) || this.ReadOnly)
+				return;
+			e.Handled = true;
+			int start = this.SelectionStart, end = start + this.SelectionLength;
+			// Selected places before the rest of the text become prompts, so the rest keeps its places.
+			string head = this.Text.Substring(0, start);
+			string tail = end < this.Text.Length ? new string(this.Prompt, end - start) + this.Text.Substring(end) : string.Empty;
+			if (!this.Fill(places, ref head, ref tail, e.KeyChar))
+				return;
+			this.Text = head + tail;
+			this.SelectionStart = head.Length;
 		}
 
 		void ISupportInitialize.BeginInit()

@@ -96,11 +96,21 @@ namespace Infragistics.Win.UltraWinSchedule
 			}
 		}
 
-		/// <summary>A date the user picks or types fills an empty control again; every change redraws it.</summary>
+		/// <summary>
+		/// A date the user picks or types fills an empty control again and, outside the CalendarInfo's MinDate..MaxDate, is held at
+		/// the nearer one (raising ValueChanged once, with the held date), as the spin holds it; every change redraws it.
+		/// </summary>
 		protected override void OnValueChanged(EventArgs eventargs)
 		{
 			if (!this.settingValue)
+			{
 				this.isNull = false;
+				if (this.CalendarInfo != null && (base.Value < this.CalendarInfo.MinDate || base.Value > this.CalendarInfo.MaxDate))
+				{
+					base.Value = base.Value < this.CalendarInfo.MinDate ? this.CalendarInfo.MinDate : this.CalendarInfo.MaxDate;
+					return;
+				}
+			}
 			this.Invalidate();
 			base.OnValueChanged(eventargs);
 		}

@@ -9,7 +9,7 @@ namespace Infragistics.Win.UltraWinSchedule
 	{
 		public Infragistics.Win.Appearance TimeSlotDescriptorAppearance { get; } = new Infragistics.Win.Appearance();
 		public UIElementBorderStyle BorderStyle { get; set; }
-		/// <summary>Whether the view shows the calendar's AlternateSelectedDateRanges as its days (kept).</summary>
+		/// <summary>Whether the view shows the calendar's AlternateSelectedDateRanges as its days instead of its SelectedDateRanges.</summary>
 		public bool UseAlternateSelectedDateRanges { get; set; }
 
 		private Infragistics.Win.Appearance appearance;
@@ -295,13 +295,13 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		private readonly System.Collections.Generic.Dictionary<System.DateTime, VisibleDay> visibleDays = new System.Collections.Generic.Dictionary<System.DateTime, VisibleDay>();
 
-		/// <summary>The days shown: those of the calendar's selected date ranges (today when none is selected).</summary>
+		/// <summary>The days shown: those of the calendar's selected (or, with UseAlternateSelectedDateRanges, alternate selected) date ranges (today when none is selected).</summary>
 		public VisibleDaysCollection VisibleDays
 		{
 			get
 			{
 				VisibleDaysCollection days = new VisibleDaysCollection();
-				foreach (DateRange range in this.CalendarInfo.SelectedDateRanges)
+				foreach (DateRange range in this.UseAlternateSelectedDateRanges ? this.CalendarInfo.AlternateSelectedDateRanges : this.CalendarInfo.SelectedDateRanges)
 					for (System.DateTime date = range.StartDate.Date; date <= range.EndDate.Date; date = date.AddDays(1))
 						days.Add(this.VisibleDayOf(date));
 				if (days.Count == 0)

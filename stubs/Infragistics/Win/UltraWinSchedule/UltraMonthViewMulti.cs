@@ -201,9 +201,15 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.ScrollMonths(this.FirstMonth, -System.Math.Sign(e.Delta));
 		}
 
-		/// <summary>Scrolls the month into view (the stand-in draws no months).</summary>
+		/// <summary>Scrolls the month into view: a month before the first shown becomes the first, one after the last shown the last.</summary>
 		public void EnsureVisible(Month month)
 		{
+			System.DateTime first = new System.DateTime(month.Year.YearNumber, month.MonthNumber, 1);
+			int shown = System.Math.Max(1, this.VisibleMonths.Count);
+			if (first < this.FirstMonth)
+				this.ScrollMonths(first, 0);
+			else if (first >= this.FirstMonth.AddMonths(shown))
+				this.ScrollMonths(first, 1 - shown);
 		}
 
 		public bool AllowFocus { get; set; } = true;

@@ -27,14 +27,17 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>The calendar the week was had from: its WeekRule and first day of the week number the weeks.</summary>
 		internal UltraCalendarInfo CalendarInfo { get; set; }
 
-		/// <summary>The week's number in its year, by the calendar's week rule and first day of the week (else the culture's first day, counting from January 1).</summary>
+		/// <summary>The week's number in its year, by the calendar's week rule and first day of the week (else the culture's first day, counting from January 1);
+		/// taken from the day that decides the week's year under the rule: its last (FirstDay), fourth (FirstFourDayWeek) or first (FirstFullWeek).</summary>
 		public int WeekNumber
 		{
 			get
 			{
+				CalendarWeekRule rule = this.CalendarInfo == null ? CalendarWeekRule.FirstDay : this.CalendarInfo.WeekRule;
+				DateTime day = this.FirstDate.AddDays(rule == CalendarWeekRule.FirstDay ? 6 : rule == CalendarWeekRule.FirstFourDayWeek ? 3 : 0);
 				return this.CalendarInfo == null
-					? CultureInfo.CurrentCulture.Calendar.GetWeekOfYear(this.FirstDate, CalendarWeekRule.FirstDay, CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek)
-					: CultureInfo.CurrentCulture.Calendar.GetWeekOfYear(this.FirstDate, this.CalendarInfo.WeekRule, this.CalendarInfo.FirstDayOfWeekResolved);
+					? CultureInfo.CurrentCulture.Calendar.GetWeekOfYear(day, rule, CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek)
+					: CultureInfo.CurrentCulture.Calendar.GetWeekOfYear(day, rule, this.CalendarInfo.FirstDayOfWeekResolved);
 			}
 		}
 		public Year Year { get; private set; }

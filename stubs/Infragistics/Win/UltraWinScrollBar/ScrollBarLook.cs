@@ -20,13 +20,20 @@ namespace Infragistics.Win.UltraWinScrollBar
 			set { this.viewStyle = value; if (this.Changed != null) this.Changed(this, EventArgs.Empty); }
 		}
 		public ScrollBarArrowStyle ScrollBarArrowStyle { get; set; }
-		public DefaultableBoolean ShowMinMaxButtons { get; set; }
+		private DefaultableBoolean showMinMaxButtons;
+
+		/// <summary>Whether the bars show buttons to their ends; a change draws them again.</summary>
+		public DefaultableBoolean ShowMinMaxButtons
+		{
+			get { return this.showMinMaxButtons; }
+			set { this.showMinMaxButtons = value; if (this.Changed != null) this.Changed(this, EventArgs.Empty); }
+		}
 		public Appearance ButtonAppearanceHorizontal { get; set; } = new Appearance();
 		public Appearance ButtonAppearanceVertical { get; set; } = new Appearance();
 		private int verticalScrollBarWidth;
 		private int horizontalScrollBarHeight;
 
-		/// <summary>Raised when a scroll bar size or the view style changes, so that the control drawing the bars draws them again.</summary>
+		/// <summary>Raised when a scroll bar size, the view style, the min/max buttons or the thumb's colours change, so that the control drawing the bars draws them again.</summary>
 		internal event EventHandler Changed;
 
 		/// <summary>The vertical bar's width (0: the system's).</summary>
@@ -66,8 +73,18 @@ namespace Infragistics.Win.UltraWinScrollBar
 
 		public Appearance ThumbAppearance
 		{
-			get { return this.thumbAppearance ?? (this.thumbAppearance = new Appearance()); }
-			set { this.thumbAppearance = value; }
+			get
+			{
+				if (this.thumbAppearance == null)
+					this.ThumbAppearance = new Appearance();
+				return this.thumbAppearance;
+			}
+			set
+			{
+				this.thumbAppearance = value;
+				if (value != null)
+					value.Changed += (sender, e) => { if (this.Changed != null) this.Changed(this, EventArgs.Empty); };
+			}
 		}
 	}
 }

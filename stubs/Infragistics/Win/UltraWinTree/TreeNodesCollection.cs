@@ -76,20 +76,28 @@ namespace Infragistics.Win.UltraWinTree
 				this.Tree.Invalidate();
 		}
 
+		/// <summary>The order of the level by the Sort and SortComparer resolved for it; null where Default and None keep the order.</summary>
+		private static System.Comparison<UltraTreeNode> SortOrder(UltraTree tree, int level)
+		{
+			Override levelOverride = tree.NodeLevelOverrides.Find(level);
+			SortType sort = levelOverride != null && levelOverride.Sort != SortType.Default ? levelOverride.Sort : tree.Override.Sort;
+			System.Collections.IComparer comparer = (levelOverride != null ? levelOverride.SortComparer : null) ?? tree.Override.SortComparer;
+			if (sort != SortType.Ascending && sort != SortType.Descending)
+				return null;
+			bool descending = sort == SortType.Descending;
+			System.Comparison<UltraTreeNode> compare = (x, y) => comparer != null ? comparer.Compare(x, y) : string.Compare(x.Text, y.Text, System.StringComparison.CurrentCulture);
+			return (x, y) => descending ? compare(y, x) : compare(x, y);
+		}
+
 		/// <summary>Orders these nodes and their descendants by the Sort and SortComparer resolved for each level (a stable sort; Default and None keep the order).</summary>
 		internal void SortBySettings(UltraTree tree)
 		{
 			if (this.nodes.Count == 0)
 				return;
-			int level = this.nodes[0].Level;
-			Override levelOverride = tree.NodeLevelOverrides.Find(level);
-			SortType sort = levelOverride != null && levelOverride.Sort != SortType.Default ? levelOverride.Sort : tree.Override.Sort;
-			System.Collections.IComparer comparer = (levelOverride != null ? levelOverride.SortComparer : null) ?? tree.Override.SortComparer;
-			if (sort == SortType.Ascending || sort == SortType.Descending)
+			System.Comparison<UltraTreeNode> order = SortOrder(tree, this.nodes[0].Level);
+			if (order != null)
 			{
-				bool descending = sort == SortType.Descending;
-				System.Comparison<UltraTreeNode> compare = (x, y) => comparer != null ? comparer.Compare(x, y) : string.Compare(x.Text, y.Text, System.StringComparison.CurrentCulture);
-				List<UltraTreeNode> sorted = System.Linq.Enumerable.ToList(System.Linq.Enumerable.OrderBy(this.nodes, n => n, System.Collections.Generic.Comparer<UltraTreeNode>.Create((x, y) => descending ? compare(y, x) : compare(x, y))));
+				List<UltraTreeNode> sorted = System.Linq.Enumerable.ToList(System.Linq.Enumerable.OrderBy(this.nodes, n => n, System.Collections.Generic.Comparer<UltraTreeNode>.Create(order)));
 				this.nodes.Clear();
 				this.nodes.AddRange(sorted);
 			}
@@ -129,6 +137,14 @@ namespace Infragistics.Win.UltraWinTree
 			if (node.ParentCollection != null)
 				node.ParentCollection.Remove(node);
 			node.ParentCollection = this;
+			// A sorted level takes the node at its place in the order, after its equals.
+			System.Comparison<UltraTreeNode> order = this.Tree != null ? SortOrder(this.Tree, node.Level) : null;
+			if (order != null)
+			{
+				index = this.nodes.FindIndex(n => order(n, node) > 0);
+				if (index < 0)
+					index = this.nodes.Count;
+			}
 			this.nodes.Insert(index, node);
 			if (this.Tree != null)
 			{

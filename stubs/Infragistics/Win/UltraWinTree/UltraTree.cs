@@ -1640,7 +1640,7 @@ namespace Infragistics.Win.UltraWinTree
 			return keyData == Keys.F2 || base.IsInputKey(keyData);
 		}
 
-		/// <summary>F2 edits the active cell, else the active node's label.</summary>
+		/// <summary>F2 edits the active cell, else the active node's label. Ctrl+X and Ctrl+C cut and copy the selected nodes, Ctrl+V pastes under the active node, where AllowCut, AllowCopy and AllowPaste don't forbid it.</summary>
 		protected override void OnKeyDown(KeyEventArgs e)
 		{
 			base.OnKeyDown(e);
@@ -1648,6 +1648,23 @@ namespace Infragistics.Win.UltraWinTree
 				e.Handled = this.BeginCellEdit(this.activeCell);
 			else if (e.KeyCode == Keys.F2 && this.activeNode != null)
 				e.Handled = this.BeginLabelEdit(this.activeNode);
+			else if (e.Control && (e.KeyCode == Keys.X || e.KeyCode == Keys.C) && this.selectedNodes.Count > 0)
+			{
+				bool cut = e.KeyCode == Keys.X;
+				foreach (UltraTreeNode node in this.selectedNodes)
+					if (this.ResolveSetting(node, o => cut ? o.AllowCut : o.AllowCopy, DefaultableBoolean.Default) == DefaultableBoolean.False)
+						return;
+				if (cut)
+					this.CutSelectedNodes();
+				else
+					this.CopySelectedNodes();
+				e.Handled = true;
+			}
+			else if (e.Control && e.KeyCode == Keys.V && this.activeNode != null && this.ResolveSetting(this.activeNode, o => o.AllowPaste, DefaultableBoolean.Default) != DefaultableBoolean.False)
+			{
+				this.PasteNodes(this.activeNode);
+				e.Handled = true;
+			}
 		}
 
 		private static void AddVisibleNodes(TreeNodesCollection nodes, List<UltraTreeNode> visible)

@@ -35,7 +35,19 @@ namespace Infragistics.Win.UltraWinTree
 			set { this.key = value; }
 		}
 
-		public string Text { get; set; }
+		private string text;
+
+		/// <summary>The node's label; a change redraws the tree.</summary>
+		public string Text
+		{
+			get { return this.text; }
+			set
+			{
+				this.text = value;
+				if (this.Control != null)
+					this.Control.Invalidate();
+			}
+		}
 
 		/// <summary>The texts of the node and its ancestors, joined by the tree's path separator.</summary>
 		public string FullPath
