@@ -73,8 +73,8 @@ Public Class FrmMainTests
         Assert.Null(Table.Columns(5).Filter)
     End Sub
 
-    <Fact>
-    Public Sub ExportModifications_SavesTheChangedWorkbook()
+    ''' <summary>Clicks Export Modifications, answers its save dialog with the file, and hands the saved file to the check.</summary>
+    Private Sub ExportTo(check As Action(Of String))
         Dim file = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".xlsx")
         Dim answer As EventHandler = Nothing
         answer = Sub(s, e)
@@ -87,17 +87,9 @@ Public Class FrmMainTests
                      DirectCast(GetType(FileDialog).GetField("openSaveButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog), Button).PerformClick()
                  End Sub
         Try
-            Find(Of UltraComboEditor)("cboTableStyle").SelectedIndex = 5
-            Find(Of UltraComboEditor)("cboSortConditionColumn5").SelectedIndex = 1
             AddHandler Application.Idle, answer
             Find(Of UltraButton)("btnExportModifications").PerformClick()
-
-            Dim saved = Workbook.Load(file)
-            Dim table = saved.Worksheets("Sales").Tables(0)
-            Assert.Equal("SalesTable", table.Name)
-            Assert.Equal(Find(Of UltraComboEditor)("cboTableStyle").Items(5).DisplayText, table.Style.Name)
-            Dim units = Enumerable.Range(1, 24).Select(Function(r) CDbl(saved.Worksheets("Sales").Rows(r).Cells(4).Value)).ToList()
-            Assert.Equal(units.OrderByDescending(Function(u) u).ToList(), units)
+            check(file)
         Finally
             RemoveHandler Application.Idle, answer
             If System.IO.File.Exists(file) Then System.IO.File.Delete(file)
@@ -105,32 +97,30 @@ Public Class FrmMainTests
     End Sub
 
     <Fact>
-    Public Sub ExportModifications_HidesTheRowsTheFilterLeavesOut_AfterTheSort()
-        Dim file = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".xlsx")
-        Dim answer As EventHandler = Nothing
-        answer = Sub(s, e)
-                     Dim dialogForm = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "DialogForm")
-                     If dialogForm Is Nothing OrElse Not dialogForm.Visible Then Return
-                     RemoveHandler Application.Idle, answer
-                     Dim dialog = dialogForm.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialogForm)
-                     DirectCast(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog), ComboBox).Text = file
-                     DirectCast(GetType(FileDialog).GetField("openSaveButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog), Button).PerformClick()
-                 End Sub
-        Try
-            Find(Of UltraComboEditor)("cboSortConditionColumn5").SelectedIndex = 1
-            Find(Of UltraComboEditor)("cboFilterColumn6").SelectedIndex = 0
-            AddHandler Application.Idle, answer
-            Find(Of UltraButton)("btnExportModifications").PerformClick()
+    Public Sub ExportModifications_SavesTheChangedWorkbook()
+        Find(Of UltraComboEditor)("cboTableStyle").SelectedIndex = 5
+        Find(Of UltraComboEditor)("cboSortConditionColumn5").SelectedIndex = 1
+        ExportTo(Sub(file)
+                     Dim saved = Workbook.Load(file)
+                     Dim table = saved.Worksheets("Sales").Tables(0)
+                     Assert.Equal("SalesTable", table.Name)
+                     Assert.Equal(Find(Of UltraComboEditor)("cboTableStyle").Items(5).DisplayText, table.Style.Name)
+                     Dim units = Enumerable.Range(1, 24).Select(Function(r) CDbl(saved.Worksheets("Sales").Rows(r).Cells(4).Value)).ToList()
+                     Assert.Equal(units.OrderByDescending(Function(u) u).ToList(), units)
+                 End Sub)
+    End Sub
 
-            Using saved As New ClosedXML.Excel.XLWorkbook(file)
-                Dim rows = saved.Worksheet("Sales").Table(0).DataRange.Rows().ToList()
-                Dim average = rows.Average(Function(r) r.Cell(6).GetDouble())
-                Assert.All(rows, Sub(r) Assert.Equal(r.Cell(6).GetDouble() <= average, r.WorksheetRow().IsHidden))
-            End Using
-        Finally
-            RemoveHandler Application.Idle, answer
-            If System.IO.File.Exists(file) Then System.IO.File.Delete(file)
-        End Try
+    <Fact>
+    Public Sub ExportModifications_HidesTheRowsTheFilterLeavesOut_AfterTheSort()
+        Find(Of UltraComboEditor)("cboSortConditionColumn5").SelectedIndex = 1
+        Find(Of UltraComboEditor)("cboFilterColumn6").SelectedIndex = 0
+        ExportTo(Sub(file)
+                     Using saved As New ClosedXML.Excel.XLWorkbook(file)
+                         Dim rows = saved.Worksheet("Sales").Table(0).DataRange.Rows().ToList()
+                         Dim average = rows.Average(Function(r) r.Cell(6).GetDouble())
+                         Assert.All(rows, Sub(r) Assert.Equal(r.Cell(6).GetDouble() <= average, r.WorksheetRow().IsHidden))
+                     End Using
+                 End Sub)
     End Sub
 
 End Class
