@@ -270,12 +270,13 @@ Public Class MainTests
     Public Sub RuledLine()
         AssertWrites("RuledLine_Click", Res.RuledLine_Description)
     End Sub
-    ''' <summary>The subsegment's repeating header starts each page its items run onto; the segment's footer ends the last.</summary>
+    ''' <summary>The subsegment's repeating header starts each page its (randomly long) items run onto; the segment's footer ends the last,
+    ''' alone where the items fill the page before it.</summary>
     <Fact>
     Public Sub SegmentsRepeatTheSubsegmentHeader()
         Dim pages As List(Of String) = PageTexts(Press("Segments_Click"))
         Assert.True(pages.Count > 1)
-        Assert.All(pages, Sub(page) Assert.Contains(Res.Segments_SubsegmentHeader, page))
+        Assert.All(pages.Where(Function(page) page.Contains(Res.Shared_Item)), Sub(page) Assert.Contains(Res.Segments_SubsegmentHeader, page))
         Assert.Contains(Res.Segments_SegmentFooter, pages.Last())
     End Sub
     <Fact>
