@@ -59,12 +59,13 @@ namespace Infragistics.Win.UltraWinDataSource
 			set
 			{
 				UltraDataColumn column = this.ParentCollection == null || this.ParentCollection.Band == null ? null : this.Band.Columns.Find(columnKey);
-				bool changed = column == null || !object.Equals(this.GetCellValue(column), value);
-				if (changed)
-					Infragistics.Win.UltraWinGrid.UltraGridRow.FilterInputVersion++;
+				if (column != null)
+				{
+					this[column] = value;
+					return;
+				}
+				Infragistics.Win.UltraWinGrid.UltraGridRow.FilterInputVersion++;
 				this.values[columnKey] = value;
-				if (changed && column != null)
-					this.ParentCollection.NotifyItemChanged(this);
 			}
 		}
 
