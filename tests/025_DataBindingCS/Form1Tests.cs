@@ -187,6 +187,19 @@ namespace DataBindingCS.Tests
         }
 
         [Fact]
+        public void ActivatingASeriesRow_LeavesTheSelectedDatesAndAppointments()
+        {
+            Func<string[]> dates = () => this.Calendar.SelectedDateRanges.Select(r => r.StartDate.ToShortDateString() + "-" + r.EndDate.ToShortDateString()).ToArray();
+            string[] before = dates();
+            // The first ten rows are the daily series; take one that starts on a day not selected.
+            UltraGridRow row = this.Appointments.Rows.Cast<UltraGridRow>().Take(10).First(r => !this.Calendar.SelectedDateRanges.Any(d => d.StartDate.Date <= ((DateTime)r.Cells["StartDateTime"].Value).Date && ((DateTime)r.Cells["StartDateTime"].Value).Date <= d.EndDate.Date));
+            this.Appointments.ActiveRow = row;
+
+            Assert.Equal(before, dates());
+            Assert.Empty(this.Calendar.SelectedAppointments);
+        }
+
+        [Fact]
         public void SelectingAnAppointment_MovesTheGridToItsRow()
         {
             this.Calendar.SelectedAppointments.Add(this.Calendar.Appointments[55]);

@@ -113,28 +113,32 @@ namespace EmbeddableEditors.Tests
         }
 
         [Fact]
-        public void AfterLabelEdit_StripsTheOrderDatePrefix()
+        public void OrderDateNode_IsEditedInADatePicker_LaidOutByTheMask()
         {
             UltraTreeNode dateNode = this.FieldNode("OrderDate");
             dateNode.BeginEdit();
-            TextBox box = this.Tree.Controls.OfType<TextBox>().Single();
-            Assert.StartsWith(Properties.Resources.OrderDate, box.Text);
+            DateTimePicker picker = this.Tree.Controls.OfType<DateTimePicker>().Single();
+            Assert.Equal(Properties.Resources.OrderDate + DateTime.Parse(dateNode.Text).ToString("MM/dd/yyyy"), picker.Text);
 
-            box.Text = Properties.Resources.OrderDate + "1997-06-01";
+            picker.Value = new DateTime(1997, 6, 1);
             dateNode.EndEdit(false);
 
-            Assert.Equal("1997-06-01", dateNode.Text);
+            Assert.Equal(new DateTime(1997, 6, 1).ToString("MM/dd/yyyy"), dateNode.Text);
         }
 
         [Fact]
-        public void AfterLabelEdit_LeavesOtherColumnsAsTyped()
+        public void FreightNode_IsEditedThroughItsMask_WhichRefusesLetters()
         {
             UltraTreeNode freightNode = this.FieldNode("Freight");
             freightNode.BeginEdit();
-            this.Tree.Controls.OfType<TextBox>().Single().Text = "Order Date: 12.50";
+            UltraMaskedEdit box = this.Tree.Controls.OfType<UltraMaskedEdit>().Single();
+            box.SelectAll();
+            MethodInfo keyPress = typeof(Control).GetMethod("OnKeyPress", BindingFlags.Instance | BindingFlags.NonPublic);
+            foreach (char c in "abc12.5")
+                keyPress.Invoke(box, new object[] { new KeyPressEventArgs(c) });
             freightNode.EndEdit(false);
 
-            Assert.Equal("Order Date: 12.50", freightNode.Text);
+            Assert.Equal("Freight: $12.5", freightNode.Text);
         }
 
         [Fact]

@@ -174,4 +174,28 @@ Public Class Form1Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub EditingANodeLevelsAppearance_RedrawsTheDisplayTreeAtOnce()
+        ' As a click would, the appearance tree takes the focus before the double-click.
+        form.AppearanceTree.Focus()
+        Application.DoEvents()
+        Dim level0 = form.AppearanceTree.Nodes("Control").Nodes("NodeLevel 0")
+        level0.Expanded = True
+        level0.Nodes(0).Expanded = True
+        level0.Nodes(0).Nodes(1).Expanded = True
+        Dim p = Middle(level0.Nodes(0).Nodes(1).Nodes(0))
+        Raise(form.AppearanceTree, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0))
+        Raise(form.AppearanceTree, "OnDoubleClick", EventArgs.Empty)
+        Dim editor = OpenEditor()
+        Application.DoEvents()
+        Dim painted = 0
+        AddHandler form.DisplayTree.Paint, Sub(sender, e) painted += 1
+
+        ComponentModel.TypeDescriptor.GetProperties(editor.PropertyGrid1.SelectedObject)("ForeColor").SetValue(editor.PropertyGrid1.SelectedObject, Color.Red)
+        Application.DoEvents()
+
+        Assert.Same(form.DisplayTree.NodeLevelOverrides(0).NodeAppearance, editor.PropertyGrid1.SelectedObject)
+        Assert.True(painted > 0)
+    End Sub
+
 End Class

@@ -143,6 +143,26 @@ Public Class FrmBalanceSheetTests
     End Sub
 
     <Fact>
+    Public Sub LettersTypedIntoTheStartingBalance_AreRefused_SoTheBoxShowsTheBalanceTheFiguresUse()
+        Dim form As New frmBalanceSheet()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim box = form.uceStartingBalance
+            box.SelectAll()
+            ' Each character reaches the box as the keyboard sends it (WM_CHAR); the box puts in what isn't refused.
+            For Each c In "abc1000"
+                GetType(TextBox).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, New Object() {Message.Create(box.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+            Next
+            Assert.Equal("1000", box.Text)
+            GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, New Object() {EventArgs.Empty})
+            Assert.Equal(1295D, CDec(form.ugBalanceSheet.Rows(0).Cells("Balance").Value))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TextThatIsNoAmountInAPaymentCell_ShowsTheGridsMessage_AndKeepsThePayment()
         Dim form As New frmBalanceSheet()
         Try

@@ -154,4 +154,32 @@ Public Class FormSpinWrapTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub CalendarComboArrowClick_DropsDownACalendarThatShowsItsDays()
+        Using form As New FormSpinWrap()
+            form.Show()
+            Dim combo = form.ultraCalendarCombo1
+            GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(combo, New Object() {New MouseEventArgs(MouseButtons.Left, 1, combo.Width - 8, combo.Height \ 2, 0)})
+            For i = 1 To 10
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            Next
+            ' The rows of day numbers, below the month's title (two font heights) and the day names (one).
+            Dim h = combo.CalendarFont.Height
+            Dim days = combo.RectangleToScreen(New Rectangle(4, combo.Height + 3 * h + 4, 7 * h, 4 * h))
+            Dim dark = 0
+            Using shot As New Bitmap(days.Width, days.Height)
+                Using g = Graphics.FromImage(shot)
+                    g.CopyFromScreen(days.Location, Point.Empty, days.Size)
+                End Using
+                For x = 0 To shot.Width - 1
+                    For y = 0 To shot.Height - 1
+                        If shot.GetPixel(x, y).GetBrightness() < 0.25F Then dark += 1
+                    Next
+                Next
+            End Using
+            Assert.True(dark > 50, dark & " dark pixels where the days show")
+        End Using
+    End Sub
+
 End Class

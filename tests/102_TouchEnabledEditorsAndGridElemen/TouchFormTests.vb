@@ -126,6 +126,55 @@ Public Class TouchFormTests
     End Sub
 
     <Fact>
+    Public Sub AddButtons_WithSpinButtons_PutTheRightButtonBeforeTheSpinArrows_WithAndWithoutTouch()
+        Using form As New TouchForm()
+            form.Show()
+            Toggle(form, "ultraCheckEditor_AddSpinButton")
+            Toggle(form, "ultraCheckEditor_AddButtonRightLeft")
+            For Each withTouch In {True, False}
+                If Not withTouch Then Find(Of UltraButton)(form, "btnEnableTouch").PerformClick()
+                For Each name In {"ultraDateTimeEditor", "ultraCurrencyEditor", "ultraMaskedEdit"}
+                    Dim editor = form.Controls.Find(name, True).Single()
+                    Dim spin = editor.Controls.Cast(Of Control)().Single(Function(c) c.GetType().Name = "SpinButtonsStrip")
+                    Dim buttons = editor.Controls.OfType(Of Button)().OrderBy(Function(b) b.Left).ToList()
+                    Assert.Equal(2, buttons.Count)
+                    Assert.True(buttons(1).Right <= spin.Left, name)
+                Next
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AddButtons_LeaveTheTimeZoneEditorsTextRightOfTheLeftButton()
+        Using form As New TouchForm()
+            form.Show()
+            Toggle(form, "ultraCheckEditor_AddButtonRightLeft")
+            Dim zones = Find(Of UltraTimeZoneEditor)(form, "ultraTimeZoneEditor")
+            zones.Refresh()
+            ' Mono's drop-down list draws its item in its text area.
+            Dim textArea = DirectCast(GetType(ComboBox).GetField("text_area", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(zones), Rectangle)
+            Assert.True(textArea.Left >= zones.Controls.OfType(Of Button)().Min(Function(b) b.Right))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AddButtons_ShowOnTheComboAndTheColorPicker()
+        Using form As New TouchForm()
+            form.Show()
+            Toggle(form, "ultraCheckEditor_AddButtonRightLeft")
+            Dim combo = Find(Of UltraCombo)(form, "ultraCombo")
+            For Each editor As Control In {combo, Find(Of UltraColorPicker)(form, "ultraColorPicker")}
+                Dim buttons = editor.Controls.OfType(Of Button)().OrderBy(Function(b) b.Left).ToList()
+                Assert.Equal(2, buttons.Count)
+                Assert.Equal(0, buttons(0).Left)
+                Assert.True(buttons(1).Left > buttons(0).Right + editor.Width \ 3)
+            Next
+            ' The combo's right button stands before its drop-down arrow.
+            Assert.True(combo.Controls.OfType(Of Button)().Max(Function(b) b.Right) <= combo.Width - 18)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AddSpinButtons_FlipsTheSpinButtonStyles()
         Using form As New TouchForm()
             form.Show()

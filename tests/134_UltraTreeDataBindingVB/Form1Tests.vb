@@ -169,6 +169,21 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub BindingInvoiceDetails_AfterLoad_SortsTheRootNodesAscending()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            form.optBindTo.CheckedIndex = 3
+            Dim texts = form.ultraTree1.Nodes.Select(Function(n) n.Text).ToArray()
+            Assert.True(texts.Length > 1)
+            Assert.Equal(texts.OrderBy(Function(t) t, StringComparer.CurrentCulture).ToArray(), texts)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CheckBoxes_StandClearOfTheGroupBoxes()
         Using form As New Form1()
             For Each check In {form.chkAutoFitColumns, form.chkAlwaysShowBandNodes}

@@ -137,6 +137,24 @@ Public Class SamplesFormTests
     End Sub
 
     <Fact>
+    Public Sub MaxZoomEditor_ShowsThePercentMask_AndTakesThreeTypedDigitsAtMost()
+        Run(Sub(form)
+                Dim editor = Member(Of UltraNumericEditor)(form, "uneMaxZoom")
+                Assert.Equal("300%", editor.Text)
+                ' Each character reaches the editor's box as the keyboard sends it (WM_CHAR); the box puts in what isn't refused.
+                Dim box = editor.Controls.OfType(Of TextBox)().Single()
+                box.SelectAll()
+                For Each c In "1500"
+                    GetType(TextBox).GetMethod("WndProc", Flags).Invoke(box, New Object() {Message.Create(box.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+                Next
+                Assert.Equal("150%", editor.Text)
+                Dim e As New CancelEventArgs()
+                GetType(Control).GetMethod("OnValidating", Flags).Invoke(editor, New Object() {e})
+                Assert.Equal(150, Member(Of UltraTrackBar)(form, "utbZoomFactor").MaxValue)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MaxZoomBelowHundred_IsRefusedWithAMessage()
         Run(Sub(form)
                 ' The refusal shows a message box; a timer closes it so the test goes on.

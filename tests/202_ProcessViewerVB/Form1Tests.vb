@@ -10,6 +10,8 @@ Public Class Form1Tests
 
     Public Sub New()
         form.Show()
+        ' The tests run the load timer's handler themselves (LoadProcesses), not at the timer's moment.
+        form.timer1.Enabled = False
         Application.DoEvents()
     End Sub
 
@@ -25,15 +27,15 @@ Public Class Form1Tests
         Return DirectCast(form.Controls.Find(name, True).Single(), T)
     End Function
 
-    ''' <summary>Runs the load timer's handler the way its Elapsed event does.</summary>
-    ''' <summary>Raises the timer's handler. A process of the machine that exits while the handler lists
-    ''' them makes it throw (the sample's own race); the list is then loaded again.</summary>
+    ''' <summary>Runs the load timer's handler the way its Elapsed event does. On this runtime a process of the
+    ''' machine that exits while the handler lists it makes the handler throw; the list is then loaded again,
+    ''' until one pass meets no such exit.</summary>
     Private Sub LoadProcesses()
-        For attempt = 1 To 3
+        For attempt = 1 To 200
             Try
                 GetType(Form1).GetMethod("timer1_Elapsed", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, New Object() {Nothing, Nothing})
                 Return
-            Catch e As TargetInvocationException When TypeOf e.InnerException Is InvalidOperationException AndAlso attempt < 3
+            Catch e As TargetInvocationException When TypeOf e.InnerException Is InvalidOperationException AndAlso attempt < 200
                 Find(Of ListView)("lvProcesses").Items.Clear()
                 GetType(Form1).GetField("processesLoaded", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(form, False)
             End Try

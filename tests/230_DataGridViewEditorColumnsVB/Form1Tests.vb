@@ -93,4 +93,65 @@ Public Class Form1Tests
         End Try
     End Sub
 
+    ' The mask cell is edited in the masked edit: letters are refused, and the digits fill "nnn.nn" and are written back.
+    <Fact>
+    Public Sub MaskCell_RefusesLetters_AndWritesTheMaskedNumberBack()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Dim grid = Find(Of DataGridView)(form, "dataGridView1")
+            grid.CurrentCell = grid.Rows(0).Cells("UltraMaskEditorColumn")
+            grid.BeginEdit(True)
+            Dim editor = Assert.IsAssignableFrom(Of Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit)(grid.EditingControl)
+            Dim onKeyPress = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            For Each c As Char In "ab12345"
+                onKeyPress.Invoke(editor, New Object() {New KeyPressEventArgs(c)})
+            Next
+            Assert.Equal("123.45", editor.Text)
+            Assert.True(grid.EndEdit())
+            Assert.False(grid.IsCurrentCellInEditMode)
+            Assert.Equal(123.45D, grid.Rows(0).Cells("UltraMaskEditorColumn").Value)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    ' The calendar cell is edited in the calendar combo (a date picker with its drop-down calendar); the date picked is written back.
+    <Fact>
+    Public Sub CalendarCell_IsEditedInTheCalendarCombo_WhoseDateIsWrittenBack()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Dim grid = Find(Of DataGridView)(form, "dataGridView1")
+            grid.CurrentCell = grid.Rows(0).Cells("UltraCalendarComboColumn")
+            grid.BeginEdit(True)
+            Dim editor = Assert.IsAssignableFrom(Of Infragistics.Win.UltraWinSchedule.UltraCalendarCombo)(grid.EditingControl)
+            editor.Value = New Date(2027, 12, 31)
+            Assert.True(grid.EndEdit())
+            Assert.False(grid.IsCurrentCellInEditMode)
+            Assert.Equal(New Date(2027, 12, 31), grid.Rows(0).Cells("UltraCalendarComboColumn").Value)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    ' Text pasted past the mask ("ab7" into an empty cell) is no value the cell takes: the cell stays empty and the edit ends.
+    <Fact>
+    Public Sub MaskCell_RefusedPaste_LeavesTheCellAsItWas_AndEndsTheEdit()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Dim grid = Find(Of DataGridView)(form, "dataGridView1")
+            grid.Rows(0).Cells("UltraMaskEditorColumn").Value = DBNull.Value
+            grid.CurrentCell = grid.Rows(0).Cells("UltraMaskEditorColumn")
+            grid.BeginEdit(True)
+            grid.EditingControl.Text = "ab7"
+            Assert.True(grid.EndEdit())
+            Assert.False(grid.IsCurrentCellInEditMode)
+            Assert.Equal(DBNull.Value, grid.Rows(0).Cells("UltraMaskEditorColumn").Value)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -140,6 +140,36 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub PrintPreview_PrintsTheShownNodesIndentedUnderTheirParents()
+        Dim form = LoadedForm()
+        Dim label As String = Nothing
+        Dim inkedAt As Func(Of Integer, Integer, Boolean) = Nothing
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   Dim preview = Application.OpenForms.OfType(Of Infragistics.Win.Printing.UltraPrintPreviewDialog)().FirstOrDefault()
+                                   If preview Is Nothing OrElse Not preview.Visible Then Return
+                                   timer.Stop()
+                                   label = preview.Controls.OfType(Of ToolStrip)().Single().Items.OfType(Of ToolStripLabel)().Last().Text
+                                   Dim page = New Bitmap(preview.Controls.OfType(Of Panel)().Single().Controls.OfType(Of PictureBox)().Single().Image)
+                                   inkedAt = Function(x, y) Enumerable.Range(x, 15).Any(Function(px) Enumerable.Range(y, 12).Any(Function(py) page.GetPixel(px, py).GetBrightness() < 0.5F))
+                                   preview.Close()
+                               End Sub
+        Try
+            timer.Start()
+            GetType(Form1).GetMethod("BtnPrintPreview_Click", Instance).Invoke(form, {form.btnPrintPreview, EventArgs.Empty})
+            Assert.Equal("Page 1 of 1", label)
+            ' "Boss" at the top margin; "Middle" on the next line, indented, not at the margin.
+            Dim lineHeight = New Font(FontFamily.GenericSansSerif, 9.0F).Height + 2
+            Assert.True(inkedAt(100, 101))
+            Assert.False(inkedAt(100, 101 + lineHeight))
+            Assert.True(inkedAt(120, 101 + lineHeight))
+        Finally
+            timer.Stop()
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Load_ShowsTheEmployeesOfTheDataFileUnderTheirSupervisors()
         Dim form As New Form1()
         Try

@@ -92,6 +92,26 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub ActivatingASeriesRow_LeavesTheSelectedDatesAndAppointments()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim info = form.ultraCalendarInfo1
+            Dim dates = Function() info.SelectedDateRanges.Select(Function(r) r.StartDate.ToShortDateString() & "-" & r.EndDate.ToShortDateString()).ToArray()
+            Dim before = dates()
+            ' The first ten rows are the daily series; take one that starts on a day not selected.
+            Dim row = form.AppointmentGrid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Take(10).First(Function(r) Not info.SelectedDateRanges.Any(Function(d) d.StartDate.Date <= CDate(r.Cells("StartDateTime").Value).Date AndAlso CDate(r.Cells("StartDateTime").Value).Date <= d.EndDate.Date))
+            form.AppointmentGrid.ActiveRow = row
+
+            Assert.Equal(before, dates())
+            Assert.Equal(0, info.SelectedAppointments.Count)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SelectingAnAppointment_MovesTheGridToItsRow()
         Dim form As New Form1()
         Try

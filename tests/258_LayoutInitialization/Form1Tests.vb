@@ -38,4 +38,20 @@ Public Class Form1Tests
         End Try
     End Sub
 
+    ' Orders' layout starts afresh from ResetDisplayLayout: one header line after the customers' two.
+    <Fact>
+    Public Sub OrdersButton_AfterCustomers_ShowsOneLineHeaders()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            form.Button1.PerformClick()
+            form.Button2.PerformClick()
+            Dim header As System.Drawing.Rectangle = form.UltraGrid1.DisplayLayout.Bands(0).Columns("CompanyName").Header.GetUIElement().Rect
+            Dim cell As System.Drawing.Rectangle = form.UltraGrid1.Rows(0).Cells("CompanyName").GetUIElement(Nothing, Nothing).Rect
+            Assert.Equal(cell.Height, header.Height)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -237,6 +237,41 @@ Public Class FormTests
     End Sub
 
     <Fact>
+    Public Sub InfoDay_RedrawsTheWholeDay()
+        Run(Sub(form)
+                Dim element = DirectCast(RightClick(form, GetType(DayUIElement), 10), DayUIElement)
+                Dim redrawn As New List(Of Rectangle)
+                AddHandler form.UltraMonthViewMulti1.Invalidated, Sub(s, e) redrawn.Add(e.InvalidRect)
+                form.menuItemInfoDay.PerformClick()
+                Assert.False(element.Day.Enabled)
+                Assert.Contains(redrawn, Function(r) r.Contains(element.Rect))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MaxDate_DaysAfterItCannotBeSelected()
+        Run(Sub(form)
+                Dim month = form.UltraMonthViewMulti1.VisibleMonths(0).Month
+                Dim first As New Date(month.Year.YearNumber, month.MonthNumber, 1)
+                form.ultraCalendarComboMaxDate.Value = first.AddMonths(1).AddDays(-1)
+                Dim late As DayUIElement = Nothing
+                Dim walk As Action(Of UIElement) = Nothing
+                walk = Sub(e)
+                           e.VerifyChildElements()
+                           For Each child As UIElement In e.ChildElements
+                               Dim d = TryCast(child, DayUIElement)
+                               If d IsNot Nothing AndAlso Not d.IsTrailingDay AndAlso d.Date = first.AddMonths(1).AddDays(14) Then late = d
+                               walk(child)
+                           Next
+                       End Sub
+                walk(form.UltraMonthViewMulti1.UIElement)
+                Dim r = late.Rect
+                Raise(form.UltraMonthViewMulti1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0))
+                Assert.False(late.Day.Selected)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RightClickOnAWeekdayHeader_HidesDayItems_AndHideHidesTheWeekday()
         Run(Sub(form)
                 Choose(form.cboDayOfWeekDisplayStyle, DayOfWeekDisplayStyle.AllMonths)

@@ -100,6 +100,45 @@ public class Form1Tests
 	}
 
 	[Fact]
+	public void MonthDimensions32_LaysOutSixMonths()
+	{
+		Run(form =>
+		{
+			UltraMonthViewMulti view = Field<UltraMonthViewMulti>(form, "ultraMonthViewMulti1");
+			Assert.Equal(4, view.VisibleMonths.Count);
+			Choose(form, "cboMonthDimensions", "3, 2");
+			Assert.Equal(6, view.VisibleMonths.Count);
+		});
+	}
+
+	[Fact]
+	public void MaxDate_GreysTheDaysAfterIt_AndTheyCannotBeSelected()
+	{
+		Run(form =>
+		{
+			UltraMonthViewMulti view = Field<UltraMonthViewMulti>(form, "ultraMonthViewMulti1");
+			Month month = view.VisibleMonths[0].Month;
+			DateTime first = new DateTime(month.Year.YearNumber, month.MonthNumber, 1);
+			Field<UltraCalendarCombo>(form, "ultraCalendarComboMaxDate").Value = first.AddMonths(1).AddDays(-1);
+			List<DayUIElement> days = new List<DayUIElement>();
+			Action<UIElement> walk = null;
+			walk = e => { e.VerifyChildElements(); foreach (UIElement c in e.ChildElements) { if (c is DayUIElement) days.Add((DayUIElement)c); walk(c); } };
+			walk(view.UIElement);
+			DayUIElement late = days.First(d => !d.IsTrailingDay && d.Date == first.AddMonths(1).AddDays(14));
+			Raise(view, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, late.Rect.X + late.Rect.Width / 2, late.Rect.Y + late.Rect.Height / 2, 0));
+			Assert.False(late.Day.Selected);
+			using (Bitmap face = new Bitmap(view.Width, view.Height))
+			{
+				view.DrawToBitmap(face, new Rectangle(Point.Empty, view.Size));
+				Rectangle r = late.Rect;
+				for (int x = r.Left; x < r.Right; x++)
+					for (int y = r.Top; y < r.Bottom; y++)
+						Assert.True(face.GetPixel(x, y).GetBrightness() > 0.4f);
+			}
+		});
+	}
+
+	[Fact]
 	public void AddDateButton_AddsTheChosenButton()
 	{
 		Run(form =>

@@ -1259,6 +1259,41 @@ Public Class FormsATests
         End Try
     End Sub
 
+    ' frm51MiscFeatures: combo buttons: the combo shows its buttons, left of its text the check, editor, drop-down and spin buttons, right of it the other spin buttons before its arrow; a click on each does its job.
+    <Fact>
+    Public Sub MiscFeatures51_ComboButtons_ShowBesideTheTextAndAct()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frm51MiscFeatures = OpenSample(Of frm51MiscFeatures)(explorer, "MiscFeatures51")
+            SelectTab51(form, form.ultraTabPage_Main_ComboButtons)
+            Dim combo As UltraCombo = form.ultraComboCustomButtons
+            Dim shown As List(Of Button) = combo.Controls.OfType(Of Button)().OrderBy(Function(b) b.Left).ToList()
+            ' Check, editor, drop-down, up and down on the left; up and down on the right.
+            Assert.Equal(7, shown.Count)
+            For i As Integer = 1 To 6
+                Assert.True(shown(i).Left >= shown(i - 1).Right)
+            Next
+            Assert.True(shown(5).Left - shown(4).Right > combo.Width \ 4)
+            Assert.True(shown(6).Right <= combo.Width - 18)
+            shown(3).PerformClick()
+            Assert.Same(combo.Rows(0), combo.SelectedRow)
+            Assert.Equal(combo.Rows(0).Cells("State").Value, combo.Text)
+            shown(6).PerformClick()
+            Assert.Same(combo.Rows(combo.Rows.Count - 1), combo.SelectedRow)
+            shown(1).PerformClick()
+            Assert.Equal(DBNull.Value, combo.Value)
+            Assert.Equal("", combo.Text)
+            shown(2).PerformClick()
+            Assert.True(combo.IsDroppedDown)
+            shown(2).PerformClick()
+            Assert.False(combo.IsDroppedDown)
+            shown(0).PerformClick()
+            Assert.Equal(Color.Red, combo.Appearance.BackColor)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
     ' frm51MiscFeatures: limit to list: the box turns it on; the button tells whether the text is a list item.
     <Fact>
     Public Sub MiscFeatures51_LimitToList()
@@ -1358,13 +1393,16 @@ Public Class FormsATests
         End Try
     End Sub
 
-    ' frm51MiscFeatures: synchronous sorting: the mode picked in the combo goes to the sort and filter events; the filter list gets ten ranges.
+    ' frm51MiscFeatures: synchronous sorting: the tab fills quickly; the mode picked in the combo goes to the sort and filter events; the filter list gets ten ranges.
     <Fact>
     Public Sub MiscFeatures51_SynchronousSorting()
         Dim explorer As frmMain = NewExplorer()
         Try
             Dim form As frm51MiscFeatures = OpenSample(Of frm51MiscFeatures)(explorer, "MiscFeatures51")
+            ' The tab's 100,000 rows fill in seconds (a row being added tells no list of each of its values).
+            Dim watch As Stopwatch = Stopwatch.StartNew()
             SelectTab51(form, form.ultraTabPage_Main_SyncSort)
+            Assert.InRange(watch.Elapsed.TotalSeconds, 0, 20)
             Assert.Equal(100000, form.ultraGridSyncrhonousSorting.Rows.Count)
             form.ultraComboEditorSyncrhonousSorting_ProcessMode.Value = ProcessMode.Lazy
             Dim sortArgs As New BeforeSortChangeEventArgs()

@@ -397,7 +397,10 @@ Public Class FormsBTests
     Public Sub ExtendedMatchingFindsRowsByTypedLetters()
         Dim f As New frmExtendedMatching()
         Try
+            ' The 5,000 travelers, each with a child flight, bind in seconds (child rows are made when first asked for).
+            Dim watch As Stopwatch = Stopwatch.StartNew()
             f.Show()
+            Assert.InRange(watch.Elapsed.TotalSeconds, 0, 10)
             Dim g As UltraGrid = Grid(f, "gridSearch")
             Assert.NotNull(g)
             Assert.NotNull(g.Rows)

@@ -126,6 +126,18 @@ namespace TouchEnabledEditorsAndGridElements.CS.Tests
         }
 
         [Fact]
+        public void MaskedEditAsUInteger_TakesTypedDigitsOnly()
+        {
+            UltraMaskedEdit masked = this.Find<UltraMaskedEdit>("ultraMaskedEdit");
+            // Each character reaches the box as the keyboard sends it (WM_CHAR); the box puts in what isn't refused.
+            MethodInfo wndProc = typeof(TextBox).GetMethod("WndProc", BindingFlags.Instance | BindingFlags.NonPublic);
+            foreach (char c in "12a-b7")
+                wndProc.Invoke(masked, new object[] { Message.Create(masked.Handle, 0x102, (IntPtr)c, IntPtr.Zero) });
+            Assert.Equal("127", masked.Text);
+            Assert.Equal(127u, masked.Value);
+        }
+
+        [Fact]
         public void OptionSet_ColoursItsLabelRedOrBlue()
         {
             UltraOptionSet options = this.Find<UltraOptionSet>("ultraOptionSet");

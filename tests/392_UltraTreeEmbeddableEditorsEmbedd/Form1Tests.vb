@@ -92,23 +92,28 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub AfterLabelEdit_StripsTheOrderDatePrefix()
+    Public Sub OrderDateNode_IsEditedInADatePicker_LaidOutByTheMask()
         Dim dateNode = FieldNode("OrderDate")
         dateNode.BeginEdit()
-        Dim box = form.UltraTree1.Controls.OfType(Of TextBox)().Single()
-        Assert.StartsWith(UltraTree_EmbeddableEditors.EmbeddableEditors.My.Resources.OrderDate, box.Text)
-        box.Text = UltraTree_EmbeddableEditors.EmbeddableEditors.My.Resources.OrderDate + "1997-06-01"
+        Dim picker = form.UltraTree1.Controls.OfType(Of DateTimePicker)().Single()
+        Assert.Equal(UltraTree_EmbeddableEditors.EmbeddableEditors.My.Resources.OrderDate + DateTime.Parse(dateNode.Text).ToString("MM/dd/yyyy"), picker.Text)
+        picker.Value = New DateTime(1997, 6, 1)
         dateNode.EndEdit(False)
-        Assert.Equal("1997-06-01", dateNode.Text)
+        Assert.Equal(New DateTime(1997, 6, 1).ToString("MM/dd/yyyy"), dateNode.Text)
     End Sub
 
     <Fact>
-    Public Sub AfterLabelEdit_LeavesOtherColumnsAsTyped()
+    Public Sub FreightNode_IsEditedThroughItsMask_WhichRefusesLetters()
         Dim freightNode = FieldNode("Freight")
         freightNode.BeginEdit()
-        form.UltraTree1.Controls.OfType(Of TextBox)().Single().Text = "Order Date: 12.50"
+        Dim box = form.UltraTree1.Controls.OfType(Of Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit)().Single()
+        box.SelectAll()
+        Dim keyPress = GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic)
+        For Each c As Char In "abc12.5"
+            keyPress.Invoke(box, New Object() {New KeyPressEventArgs(c)})
+        Next
         freightNode.EndEdit(False)
-        Assert.Equal("Order Date: 12.50", freightNode.Text)
+        Assert.Equal("Freight: $12.5", freightNode.Text)
     End Sub
 
     <Fact>

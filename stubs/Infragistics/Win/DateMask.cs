@@ -24,6 +24,13 @@ namespace Infragistics.Win
 			for (int i = 0; i < mask.Length;)
 			{
 				char c = mask[i];
+				// A backslash makes the next character a literal.
+				if (c == '\\' && i + 1 < mask.Length)
+				{
+					format.Append("\\" + mask[i + 1]);
+					i += 2;
+					continue;
+				}
 				int run = 1;
 				while (i + run < mask.Length && mask[i + run] == c)
 					run++;

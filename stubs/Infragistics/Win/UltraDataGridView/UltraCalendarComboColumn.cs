@@ -1,7 +1,98 @@
 // Stand-in for the vendor control library (not its code): a data grid view column editing its cells in a calendar combo.
+using System;
+using System.Windows.Forms;
+using Infragistics.Win.UltraWinSchedule;
+
 namespace Infragistics.Win.UltraDataGridView
 {
+	/// <summary>Its cells are edited in a calendar combo: a date is typed part by part or picked from its drop-down calendar.</summary>
 	public class UltraCalendarComboColumn : UltraColumnBase
 	{
+		public UltraCalendarComboColumn()
+			: base(new CalendarCell())
+		{
+		}
+
+		private sealed class CalendarCell : DataGridViewTextBoxCell
+		{
+			public override Type EditType
+			{
+				get { return typeof(CalendarEditingControl); }
+			}
+
+			/// <summary>The calendar combo takes the cell's date (the base cell would put its own text box in its place).</summary>
+			public override void InitializeEditingControl(int rowIndex, object initialFormattedValue, DataGridViewCellStyle dataGridViewCellStyle)
+			{
+				((CalendarEditingControl)this.DataGridView.EditingControl).Start(this.GetValue(rowIndex));
+			}
+		}
+
+		/// <summary>The calendar combo in the cell being edited: its date, as text, is the cell's edited value.</summary>
+		private sealed class CalendarEditingControl : UltraCalendarCombo, IDataGridViewEditingControl
+		{
+			private bool starting;
+
+			/// <summary>Shows the cell's date (empty while it has none) without marking the cell changed.</summary>
+			public void Start(object value)
+			{
+				this.starting = true;
+				this.Value = value;
+				this.starting = false;
+			}
+
+			public DataGridView EditingControlDataGridView { get; set; }
+			public int EditingControlRowIndex { get; set; }
+			public bool EditingControlValueChanged { get; set; }
+
+			public object EditingControlFormattedValue
+			{
+				get { return Convert.ToString(this.Value); }
+				set
+				{
+					if (!object.Equals(value, this.EditingControlFormattedValue))
+						this.Value = string.IsNullOrEmpty(Convert.ToString(value)) ? null : (object)Convert.ToDateTime(value);
+				}
+			}
+
+			public Cursor EditingPanelCursor
+			{
+				get { return Cursors.Default; }
+			}
+
+			public bool RepositionEditingControlOnValueChange
+			{
+				get { return false; }
+			}
+
+			public object GetEditingControlFormattedValue(DataGridViewDataErrorContexts context)
+			{
+				return this.EditingControlFormattedValue;
+			}
+
+			public void ApplyCellStyleToEditingControl(DataGridViewCellStyle dataGridViewCellStyle)
+			{
+				this.Font = dataGridViewCellStyle.Font;
+			}
+
+			/// <summary>The arrow keys move between and change the date's parts.</summary>
+			public bool EditingControlWantsInputKey(Keys keyData, bool dataGridViewWantsInputKey)
+			{
+				return keyData == Keys.Left || keyData == Keys.Right || keyData == Keys.Up || keyData == Keys.Down;
+			}
+
+			public void PrepareEditingControlForEdit(bool selectAll)
+			{
+			}
+
+			/// <summary>A date the user types or picks marks the cell changed.</summary>
+			protected override void OnValueChanged(EventArgs eventargs)
+			{
+				base.OnValueChanged(eventargs);
+				if (this.starting || this.EditingControlDataGridView == null)
+					return;
+				this.EditingControlValueChanged = true;
+				this.EditingControlDataGridView.NotifyCurrentCellDirty(true);
+			}
+		}
 	}
 }

@@ -110,10 +110,12 @@ namespace Infragistics.Win.UltraWinDataSource
 		/// <summary>Adds a row holding the given values in column order (a null leaves the cell unset, so CellDataRequested gives it); bound lists are told of it.</summary>
 		public UltraDataRow Add(params object[] cellValues)
 		{
-			UltraDataRow row = new UltraDataRow(this);
+			// The row joins the collection once its values are set, so no bound list is told of each value.
+			UltraDataRow row = new UltraDataRow((UltraDataRowsCollection)null);
 			for (int i = 0; i < cellValues.Length; i++)
 				if (cellValues[i] != null)
 					row[this.Band.Columns[i]] = cellValues[i];
+			row.ParentCollection = this;
 			this.rows.Add(row);
 			if (this.listChanged != null)
 				this.listChanged(this, new ListChangedEventArgs(ListChangedType.ItemAdded, this.rows.Count - 1));

@@ -6,7 +6,7 @@ namespace Infragistics.Win.UltraWinEditors
 {
 	/// <summary>
 	/// Each editor button becomes a plain button inside the control, the left ones at its left edge, the right ones before the
-	/// space kept at its right (a combo's arrow): a push button clicks the editor button, a state button shows and toggles its check,
+	/// space kept at its right (a combo's arrow), both inside the control's spin buttons: a push button clicks the editor button, a state button shows and toggles its check,
 	/// a spin button is two arrows side by side (up: Next, down: Previous).
 	/// </summary>
 	internal static class EditorButtonStrip
@@ -19,6 +19,8 @@ namespace Infragistics.Win.UltraWinEditors
 			public Control Owner;
 			public EditorButtonsCollection Left, Right;
 			public int RightReserve, LeftTaken, RightTaken;
+			/// <summary>Where the buttons start at the left and end at the right: inside the owner's spin buttons and the space kept at its right.</summary>
+			public int LeftEdge, RightEdge;
 			public readonly System.Collections.Generic.List<Control> Controls = new System.Collections.Generic.List<Control>();
 			/// <summary>Keeps the owner's text between the buttons again (set once the owner's text is first kept).</summary>
 			public System.Action Keep;
@@ -29,12 +31,16 @@ namespace Infragistics.Win.UltraWinEditors
 
 		private const System.Reflection.BindingFlags Inner = System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic;
 
-		/// <summary>Shows the buttons on the owner, and shows them anew whenever a button is added to or removed from either side.</summary>
+		/// <summary>Shows the buttons on the owner, and shows them anew whenever a button is added to or removed from either side (or the space kept at its right changes).</summary>
 		public static void Show(Control owner, EditorButtonsCollection left, EditorButtonsCollection right, int rightReserve)
 		{
 			Strip strip;
 			if (Shown.TryGetValue(owner, out strip))
+			{
+				strip.RightReserve = rightReserve;
+				Lay(strip);
 				return;
+			}
 			strip = new Strip { Owner = owner, Left = left, Right = right, RightReserve = rightReserve };
 			Shown.Add(owner, strip);
 			left.Changed += () => Lay(strip);
@@ -56,6 +62,14 @@ namespace Infragistics.Win.UltraWinEditors
 			}
 		}
 
+		/// <summary>Shows the owner's buttons anew (its spin buttons came or went), where it shows them.</summary>
+		internal static void Relay(Control owner)
+		{
+			Strip strip;
+			if (Shown.TryGetValue(owner, out strip))
+				Lay(strip);
+		}
+
 		private static void Lay(Strip strip)
 		{
 			foreach (Control shown in strip.Controls)
@@ -64,6 +78,13 @@ namespace Infragistics.Win.UltraWinEditors
 				shown.Dispose();
 			}
 			strip.Controls.Clear();
+			// The buttons go inside the owner's spin buttons (docked at an edge, or put before the space kept at the right).
+			Control spin = null;
+			foreach (Control child in strip.Owner.Controls)
+				if (child is SpinButtonsStrip)
+					spin = child;
+			strip.LeftEdge = spin != null && spin.Dock == DockStyle.Left ? spin.Width : 0;
+			strip.RightEdge = spin == null || spin.Dock == DockStyle.Left ? strip.Owner.ClientSize.Width - strip.RightReserve : spin.Dock == DockStyle.Right ? strip.Owner.ClientSize.Width - spin.Width : spin.Left;
 			int x = 0;
 			foreach (EditorButtonBase button in strip.Left)
 				x += Add(strip, button, x, false);
@@ -81,7 +102,11 @@ namespace Infragistics.Win.UltraWinEditors
 			strip.Owner.Invalidate();
 		}
 
-		/// <summary>A combo's text box (Mono's combo box holds one) is kept between the left buttons and the right ones, so no text hides under them.</summary>
+		/// <summary>
+		/// A combo's text box (Mono's combo box holds one) is kept between the left buttons and the right ones, so no text hides under
+		/// them; a drop-down list (no text box) draws its item in its text area, kept between them at each paint (Mono's combo lays that
+		/// area out anew on many changes, raising no event after).
+		/// </summary>
 		private static void KeepTextBetween(Strip strip)
 		{
 			if (strip.Keep != null)
@@ -92,14 +117,29 @@ namespace Infragistics.Win.UltraWinEditors
 			Control owner = strip.Owner;
 			System.Reflection.FieldInfo field = owner is ComboBox ? typeof(ComboBox).GetField("textbox_ctrl", Inner) : null;
 			Control text = field == null ? null : field.GetValue(owner) as Control;
+			System.Reflection.FieldInfo area = owner is ComboBox ? typeof(ComboBox).GetField("text_area", Inner) : null;
+			if (text == null && area != null)
+			{
+				strip.Keep = () => { };
+				owner.Paint += (sender, e) =>
+				{
+					Rectangle drawn = (Rectangle)area.GetValue(owner);
+					Rectangle kept = Rectangle.FromLTRB(strip.LeftEdge + strip.LeftTaken, drawn.Top, owner.ClientSize.Width - strip.RightTaken, drawn.Bottom);
+					if (drawn != kept)
+					{
+						area.SetValue(owner, kept);
+						owner.Invalidate();
+					}
+				};
+			}
 			if (text == null)
 				return;
 			// Where the combo itself puts its text box, as gaps from its edges.
 			int leftGap = text.Left, rightGap = owner.ClientSize.Width - text.Right;
 			System.EventHandler keep = (sender, e) =>
 			{
-				int left = System.Math.Max(leftGap, strip.LeftTaken);
-				int right = owner.ClientSize.Width - System.Math.Max(rightGap, strip.RightReserve + strip.RightTaken);
+				int left = System.Math.Max(leftGap, strip.LeftEdge + strip.LeftTaken);
+				int right = owner.ClientSize.Width - System.Math.Max(rightGap, owner.ClientSize.Width - strip.RightEdge + strip.RightTaken);
 				if (text.Left != left || text.Right != right)
 					text.SetBounds(left, text.Top, System.Math.Max(0, right - left), text.Height);
 			};
@@ -117,17 +157,12 @@ namespace Infragistics.Win.UltraWinEditors
 		{
 			object document = typeof(TextBoxBase).GetField("document", Inner)?.GetValue(box);
 			System.Reflection.FieldInfo margin = document?.GetType().GetField("left_margin", Inner);
-			System.Reflection.MethodInfo measure = typeof(TextBoxBase).GetMethod("CalculateDocument", Inner, null, System.Type.EmptyTypes, null);
-			if (margin == null || measure == null)
+			if (margin == null)
 				return;
 			if (strip.Keep == null)
 			{
-				int natural = (int)margin.GetValue(document);
-				strip.Keep = () =>
-				{
-					margin.SetValue(document, natural + strip.LeftTaken);
-					measure.Invoke(box, null);
-				};
+				// The text's margins take in the buttons and the spin buttons on each side.
+				strip.Keep = () => SpinButtonsStrip.KeepTextBetween(box, strip.LeftEdge + strip.LeftTaken, box.ClientSize.Width - strip.RightEdge + strip.RightTaken);
 				System.Reflection.EventInfo moved = document.GetType().GetEvent("CaretMoved", Inner);
 				ScrollBar scroll = typeof(TextBoxBase).GetField("hscroll", Inner)?.GetValue(box) as ScrollBar;
 				System.Reflection.PropertyInfo caret = document.GetType().GetProperty("Caret", Inner);
@@ -137,8 +172,8 @@ namespace Infragistics.Win.UltraWinEditors
 						if (box.Multiline || strip.LeftTaken + strip.RightTaken == 0)
 							return;
 						int x = ((Point)caret.GetValue(document)).X - scroll.Value;
-						int over = x - (box.ClientSize.Width - strip.RightTaken - 2);
-						int under = natural + strip.LeftTaken - x;
+						int over = x - (strip.RightEdge - strip.RightTaken - 2);
+						int under = (int)margin.GetValue(document) - x;
 						if (over > 0)
 							scroll.Value = System.Math.Min(scroll.Maximum, scroll.Value + over);
 						else if (under > 0 && scroll.Value > 0)
@@ -237,7 +272,7 @@ namespace Infragistics.Win.UltraWinEditors
 		private static void Place(Strip strip, EditorButtonBase button, Button control, int offset, bool fromRight, int width)
 		{
 			Control owner = strip.Owner;
-			int x = fromRight ? owner.ClientSize.Width - strip.RightReserve - offset - width : offset;
+			int x = fromRight ? strip.RightEdge - offset - width : strip.LeftEdge + offset;
 			control.Bounds = new Rectangle(x, 0, width, owner.ClientSize.Height);
 			control.Anchor = AnchorStyles.Top | AnchorStyles.Bottom | (fromRight ? AnchorStyles.Right : AnchorStyles.Left);
 			if (owner is UpDownBase)

@@ -47,14 +47,16 @@ namespace Infragistics.Win.UltraWinEditors
 					Anchor = AnchorStyles.Top | AnchorStyles.Bottom | AnchorStyles.Right
 				});
 			KeepTextBetween(owner, shown && onLeft ? width : 0, shown && !onLeft ? width : 0);
+			// The owner's editor buttons go inside its spin buttons.
+			EditorButtonStrip.Relay(owner);
 		}
 
 		private const System.Reflection.BindingFlags Inner = System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic;
 		private static readonly System.Runtime.CompilerServices.ConditionalWeakTable<Control, object> NaturalMargin = new System.Runtime.CompilerServices.ConditionalWeakTable<Control, object>();
 		private static readonly System.Runtime.CompilerServices.ConditionalWeakTable<Control, object> NaturalRightMargin = new System.Runtime.CompilerServices.ConditionalWeakTable<Control, object>();
 
-		/// <summary>A text box's text starts right of the buttons on its left and ends left of those on its right (Mono's text box keeps its margins in its document).</summary>
-		private static void KeepTextBetween(Control owner, int leftWidth, int rightWidth)
+		/// <summary>A text box's text starts right of the buttons on its left and ends left of those on its right, spin and editor buttons (Mono's text box keeps its margins in its document).</summary>
+		internal static void KeepTextBetween(Control owner, int leftWidth, int rightWidth)
 		{
 			TextBoxBase box = owner as TextBoxBase;
 			object document = box == null ? null : typeof(TextBoxBase).GetField("document", Inner)?.GetValue(box);

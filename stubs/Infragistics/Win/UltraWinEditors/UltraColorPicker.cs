@@ -55,12 +55,21 @@ namespace Infragistics.Win.UltraWinEditors
             set { this.Value = value; }
         }
 
-        /// <summary>Shows the colour as a swatch.</summary>
+        /// <summary>The editor buttons show on the control once it is made.</summary>
+        protected override void OnHandleCreated(EventArgs e)
+        {
+            base.OnHandleCreated(e);
+            EditorButtonStrip.Show(this, this.ButtonsLeft, this.ButtonsRight, 0);
+        }
+
+        /// <summary>Shows the colour as a swatch (between the editor buttons).</summary>
         protected override void OnPaint(PaintEventArgs e)
         {
             base.OnPaint(e);
+            int left, right;
+            EditorButtonStrip.Taken(this, out left, out right);
             using (SolidBrush brush = new SolidBrush(this.Color.IsEmpty ? this.BackColor : this.Color))
-                e.Graphics.FillRectangle(brush, this.ClientRectangle);
+                e.Graphics.FillRectangle(brush, Rectangle.FromLTRB(left, 0, this.ClientSize.Width - right, this.ClientSize.Height));
             if (StyleLook.IsDefault(this.DisplayStyle))
                 e.Graphics.DrawRectangle(SystemPens.ControlDark, 0, 0, this.Width - 1, this.Height - 1);
             else

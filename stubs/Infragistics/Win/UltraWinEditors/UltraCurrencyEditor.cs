@@ -77,6 +77,15 @@ namespace Infragistics.Win.UltraWinEditors
 			}
 			base.OnKeyDown(e);
 		}
+
+		/// <summary>A typed character that no amount holds (a letter) is refused: digits, the culture's currency symbol, separators and signs go in.</summary>
+		protected override void OnKeyPress(KeyPressEventArgs e)
+		{
+			base.OnKeyPress(e);
+			System.Globalization.NumberFormatInfo format = System.Globalization.CultureInfo.CurrentCulture.NumberFormat;
+			e.Handled |= !char.IsControl(e.KeyChar) && !char.IsDigit(e.KeyChar)
+				&& (format.CurrencySymbol + format.CurrencyDecimalSeparator + format.CurrencyGroupSeparator + format.NegativeSign + "()").IndexOf(e.KeyChar) < 0;
+		}
 		public string MaskInput { get; set; }
 		public string FormatString { get; set; }
 		public Infragistics.Win.UltraWinMaskedEdit.MaskMode MaskDisplayMode { get; set; }

@@ -220,7 +220,8 @@ namespace Infragistics.Win.UltraWinEditors
 				string format = DateMask.ToFormat(value);
 				if (format == null)
 					return;
-				this.CustomFormat = format;
+				// The picker reads literal text in quotes, not after backslashes.
+				this.CustomFormat = System.Text.RegularExpressions.Regex.Replace(format, @"\\.(\s*\\.)*\s*", m => "'" + m.Value.Replace("\\", string.Empty) + "'");
 				this.Format = DateTimePickerFormat.Custom;
 			}
 		}
@@ -243,6 +244,20 @@ namespace Infragistics.Win.UltraWinEditors
 		{
 			this.ButtonsLeft.Owner = this;
 			this.ButtonsRight.Owner = this;
+			ShowCalendarDays(this);
+		}
+
+		/// <summary>
+		/// Mono's drop-down calendar makes a day cell its font's Height high, yet draws the day names and days whole lines only,
+		/// and a line of DejaVu Sans measures a pixel taller at many sizes (8.25, 9, 10 points): it draws them clipped to the cell.
+		/// </summary>
+		internal static void ShowCalendarDays(DateTimePicker picker)
+		{
+			System.Reflection.BindingFlags inner = System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic;
+			object calendar = typeof(DateTimePicker).GetField("month_calendar", inner)?.GetValue(picker);
+			System.Drawing.StringFormat format = typeof(MonthCalendar).GetField("centered_format", inner)?.GetValue(calendar) as System.Drawing.StringFormat;
+			if (format != null)
+				format.FormatFlags &= ~System.Drawing.StringFormatFlags.LineLimit;
 		}
 
 		public DefaultableBoolean UseOsThemes { get; set; }

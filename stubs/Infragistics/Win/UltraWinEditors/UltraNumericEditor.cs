@@ -2,6 +2,7 @@
 using System;
 using System.ComponentModel;
 using System.Windows.Forms;
+using Infragistics.Win.UltraWinMaskedEdit;
 
 namespace Infragistics.Win.UltraWinEditors
 {
@@ -98,20 +99,88 @@ namespace Infragistics.Win.UltraWinEditors
 			base.Value = next >= this.minValue ? next : this.SpinWrap ? this.maxValue : this.minValue;
 		}
 
-		/// <summary>A typed number below MinValue or above MaxValue is refused: the editor keeps its value and shows it again.</summary>
+		/// <summary>
+		/// A typed number (with a MaskInput, the text less the prompts and the mask's literals around it) becomes the value; one below
+		/// MinValue or above MaxValue, or text that is no number, is refused: the editor keeps its value and shows it again.
+		/// </summary>
 		protected override void ValidateEditText()
 		{
 			decimal typed;
-			if (decimal.TryParse(this.Text, System.Globalization.NumberStyles.Number, System.Globalization.CultureInfo.CurrentCulture, out typed) && (typed < this.minValue || typed > this.maxValue))
-			{
-				this.UserEdit = false;
-				this.UpdateEditText();
-				return;
-			}
-			base.ValidateEditText();
+			string literals = string.Empty;
+			foreach (string place in this.Places)
+				if (place[0] == '\\')
+					literals += place[1];
+			string number = this.Text.Replace(this.Prompt.ToString(), string.Empty).Trim(literals.ToCharArray());
+			this.UserEdit = false;
+			if (decimal.TryParse(number, System.Globalization.NumberStyles.Number, System.Globalization.CultureInfo.CurrentCulture, out typed) && typed >= this.minValue && typed <= this.maxValue)
+				base.Value = typed;
+			this.UpdateEditText();
 		}
 
-		public string MaskInput { get; set; }
+		/// <summary>With a MaskInput the value shows put into the mask as UltraMaskedEdit puts it, less the prompts: "nnn%" shows 300 as "300%".</summary>
+		protected override void UpdateEditText()
+		{
+			base.UpdateEditText();
+			if (this.Places.Count == 0)
+				return;
+			string sign = this.Text.StartsWith("-") ? "-" : string.Empty;
+			string masked = sign + UltraMaskedEdit.Masked(this.Places, this.Prompt, this.Text.Substring(sign.Length)).Replace(this.Prompt.ToString(), string.Empty);
+			if (masked == this.Text)
+				return;
+			this.ChangingText = true;
+			this.Text = masked;
+		}
+
+		/// <summary>
+		/// With a MaskInput a typed character goes into the mask in place of the selection as in UltraMaskedEdit (one that the mask doesn't
+		/// take is refused); the number's sign, where the mask has a '-', is typed before it.
+		/// </summary>
+		protected override void OnTextBoxKeyPress(object source, KeyPressEventArgs e)
+		{
+			TextBox box = (TextBox)source;
+			System.Collections.Generic.List<string> places = this.Places;
+			if (places.Count == 0 || char.IsControl(e.KeyChar) || (e.KeyChar == '-' && box.SelectionStart == 0 && this.MaskInput.Contains("-")))
+			{
+				base.OnTextBoxKeyPress(source, e);
+				return;
+			}
+			e.Handled = true;
+			int signed = box.Text.StartsWith("-") ? 1 : 0;
+			string text = box.Text.Substring(signed), sign = signed == 1 && (box.SelectionStart > 0 || box.SelectionLength == 0) ? "-" : string.Empty;
+			int start = Math.Max(0, box.SelectionStart - signed), end = Math.Max(start, box.SelectionStart + box.SelectionLength - signed);
+			// Selected places before the rest of the text become prompts, so the rest keeps its places.
+			string head = text.Substring(0, start);
+			string tail = end < text.Length ? new string(this.Prompt, end - start) + text.Substring(end) : string.Empty;
+			if (!UltraMaskedEdit.Fill(places, this.Prompt, ref head, ref tail, e.KeyChar))
+				return;
+			box.Text = sign + head + tail;
+			box.SelectionStart = sign.Length + head.Length;
+		}
+
+		/// <summary>The places of MaskInput as UltraMaskedEdit reads them, but for a '-', the place of the number's sign; none without a MaskInput.</summary>
+		private System.Collections.Generic.List<string> Places
+		{
+			get { return UltraMaskedEdit.MaskPlaces((this.MaskInput ?? string.Empty).Replace("-", string.Empty)); }
+		}
+
+		/// <summary>The prompt character (an underscore while none is set).</summary>
+		private char Prompt
+		{
+			get { return this.PromptChar == '\0' ? '_' : this.PromptChar; }
+		}
+
+		private string maskInput;
+
+		/// <summary>The mask of the text (see UpdateEditText): setting it shows the value in it.</summary>
+		public string MaskInput
+		{
+			get { return this.maskInput; }
+			set
+			{
+				this.maskInput = value;
+				this.UpdateEditText();
+			}
+		}
 		public Infragistics.Win.UltraWinMaskedEdit.MaskMode MaskDisplayMode { get; set; }
 		public char PromptChar { get; set; }
 		public ButtonDisplayStyle SpinButtonDisplayStyle { get; set; }

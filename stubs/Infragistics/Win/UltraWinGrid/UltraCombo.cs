@@ -4,7 +4,7 @@ using System.ComponentModel;
 
 namespace Infragistics.Win.UltraWinGrid
 {
-	public class UltraCombo : UltraDropDownBase, ISupportInitialize, Infragistics.Win.ICheckedItemList
+	public class UltraCombo : UltraDropDownBase, ISupportInitialize, Infragistics.Win.ICheckedItemList, Infragistics.Win.UltraWinEditors.IEditorButtonOwner
 	{
 		/// <summary>The layout of the combo's list (the grid the rows are bound in).</summary>
 		public UltraGridLayout DisplayLayout
@@ -14,6 +14,8 @@ namespace Infragistics.Win.UltraWinGrid
 
 		public UltraCombo()
 		{
+			this.ButtonsLeft.Owner = this;
+			this.ButtonsRight.Owner = this;
 			this.autoSuggest = new Infragistics.Win.AutoSuggestList(this, this.RowTexts, () => this.AutoCompleteMode, () => Infragistics.Win.AutoSuggestFilterMode.StartsWith, null, (text, typed) =>
 			{
 				this.typedLength = typed;
@@ -124,6 +126,67 @@ namespace Infragistics.Win.UltraWinGrid
 		public event EventHandler<Infragistics.Win.UltraWinEditors.BeforeEditorButtonDropDownEventArgs> BeforeEditorButtonDropDown;
 		public event EventHandler<Infragistics.Win.UltraWinEditors.BeforeCheckStateChangedEventArgs> BeforeEditorButtonCheckStateChanged;
 
+		/// <summary>The combo's buttons act on no editor of their own here.</summary>
+		EmbeddableEditorBase Infragistics.Win.UltraWinEditors.IEditorButtonOwner.ButtonEditor
+		{
+			get { return null; }
+		}
+
+		/// <summary>
+		/// A push button raises EditorButtonClick; a check button (toggled already) raises BeforeEditorButtonCheckStateChanged with its
+		/// new state, goes back on a cancel, and the combo draws anew (a handler may change its appearance).
+		/// </summary>
+		void Infragistics.Win.UltraWinEditors.IEditorButtonOwner.OnEditorButtonClick(Infragistics.Win.UltraWinEditors.EditorButtonEventArgs e)
+		{
+			Infragistics.Win.UltraWinEditors.StateEditorButton state = e.Button as Infragistics.Win.UltraWinEditors.StateEditorButton;
+			if (state == null)
+			{
+				if (this.EditorButtonClick != null)
+					this.EditorButtonClick(this, e);
+				return;
+			}
+			Infragistics.Win.UltraWinEditors.BeforeCheckStateChangedEventArgs before = new Infragistics.Win.UltraWinEditors.BeforeCheckStateChangedEventArgs { Button = state, NewCheckState = state.CheckState };
+			if (this.BeforeEditorButtonCheckStateChanged != null)
+				this.BeforeEditorButtonCheckStateChanged(this, before);
+			if (before.Cancel)
+				state.Checked = !state.Checked;
+			this.Invalidate();
+		}
+
+		void Infragistics.Win.UltraWinEditors.IEditorButtonOwner.OnEditorSpinButtonClick(Infragistics.Win.UltraWinEditors.SpinButtonClickEventArgs e)
+		{
+			if (this.EditorSpinButtonClick != null)
+				this.EditorSpinButtonClick(this, e);
+		}
+
+		/// <summary>Raises BeforeEditorButtonDropDown; a drop-down button with no control of its own drops nothing down (its handler acts).</summary>
+		bool Infragistics.Win.UltraWinEditors.IEditorButtonOwner.OnBeforeEditorButtonDropDown(Infragistics.Win.UltraWinEditors.BeforeEditorButtonDropDownEventArgs e)
+		{
+			if (this.BeforeEditorButtonDropDown != null)
+				this.BeforeEditorButtonDropDown(this, e);
+			Infragistics.Win.UltraWinEditors.DropDownEditorButton button = e.Button as Infragistics.Win.UltraWinEditors.DropDownEditorButton;
+			return e.Cancel || button == null || button.Control == null;
+		}
+
+		/// <summary>The combo has no close-up event for its buttons.</summary>
+		void Infragistics.Win.UltraWinEditors.IEditorButtonOwner.OnAfterEditorButtonCloseUp(Infragistics.Win.UltraWinEditors.EditorButtonEventArgs e)
+		{
+		}
+
+		/// <summary>The editor buttons show on the combo once it is made, the right ones before its drop-down arrow (wider under touch metrics, which come with a new font).</summary>
+		protected override void OnHandleCreated(EventArgs e)
+		{
+			base.OnHandleCreated(e);
+			Infragistics.Win.UltraWinEditors.EditorButtonStrip.Show(this, this.ButtonsLeft, this.ButtonsRight, Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 17) + 1);
+		}
+
+		protected override void OnFontChanged(EventArgs e)
+		{
+			base.OnFontChanged(e);
+			if (this.IsHandleCreated)
+				Infragistics.Win.UltraWinEditors.EditorButtonStrip.Show(this, this.ButtonsLeft, this.ButtonsRight, Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 17) + 1);
+		}
+
 		/// <summary>The value: with check boxes whose states make the value, the list of the checked rows' values.</summary>
 		public object Value
 		{
@@ -144,6 +207,9 @@ namespace Infragistics.Win.UltraWinGrid
 						this.Text = Convert.ToString(ItemMember(row.ListObject, this.DisplayMember));
 						break;
 					}
+				// No value (DBNull too) empties the text.
+				if (value == null || value is DBNull)
+					this.Text = string.Empty;
 				if (this.ValueChanged != null)
 					this.ValueChanged(this, EventArgs.Empty);
 			}
@@ -186,9 +252,10 @@ namespace Infragistics.Win.UltraWinGrid
 					this.Value = null;
 					return;
 				}
-				this.Value = ItemMember(value.ListObject, this.ValueMember);
+				// The row's cells where its band has the members (a data source's rows), else the list object's members.
+				this.Value = !string.IsNullOrEmpty(this.ValueMember) && value.Band.Columns.Exists(this.ValueMember) ? value.Cells[this.ValueMember].Value : ItemMember(value.ListObject, this.ValueMember);
 				this.selectedRow = value;
-				this.Text = Convert.ToString(ItemMember(value.ListObject, this.DisplayMember));
+				this.Text = this.RowText(value);
 				// Selecting a row (as picking it from the list does) raises RowSelected.
 				if (this.RowSelected != null)
 					this.RowSelected(this, new RowSelectedEventArgs { Row = value });
@@ -304,17 +371,21 @@ namespace Infragistics.Win.UltraWinGrid
 			base.OnPaint(e);
 			// The drop-down button is wider under touch metrics.
 			int button = Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 17);
+			// The text shows between the editor buttons; the box in the appearance's back colour.
+			int left, right;
+			Infragistics.Win.UltraWinEditors.EditorButtonStrip.Taken(this, out left, out right);
 			System.Drawing.Rectangle box = new System.Drawing.Rectangle(0, 0, this.Width - 1, this.Height - 1);
-			e.Graphics.FillRectangle(System.Drawing.SystemBrushes.Window, box);
+			using (System.Drawing.SolidBrush back = new System.Drawing.SolidBrush(this.Appearance.BackColor.IsEmpty ? System.Drawing.SystemColors.Window : this.Appearance.BackColor))
+				e.Graphics.FillRectangle(back, box);
 			e.Graphics.DrawRectangle(System.Drawing.SystemPens.ControlDark, box);
-			System.Windows.Forms.TextRenderer.DrawText(e.Graphics, this.Text, this.Font, new System.Drawing.Rectangle(2, 0, this.Width - button - 3, this.Height), this.ForeColor, System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.Left | System.Windows.Forms.TextFormatFlags.NoPadding | System.Windows.Forms.TextFormatFlags.SingleLine | System.Windows.Forms.TextFormatFlags.EndEllipsis);
+			System.Windows.Forms.TextRenderer.DrawText(e.Graphics, this.Text, this.Font, new System.Drawing.Rectangle(2 + left, 0, this.Width - button - 3 - left - right, this.Height), this.ForeColor, System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.Left | System.Windows.Forms.TextFormatFlags.NoPadding | System.Windows.Forms.TextFormatFlags.SingleLine | System.Windows.Forms.TextFormatFlags.EndEllipsis);
 			string text = this.Text ?? string.Empty;
 			int from = this.allSelected ? 0 : this.typedLength;
 			if (this.Focused && from < text.Length)
 			{
 				// The appended part of a completed text (or the whole selected text) shows selected.
 				System.Windows.Forms.TextFormatFlags flags = System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.Left | System.Windows.Forms.TextFormatFlags.NoPadding;
-				int x = 2 + System.Windows.Forms.TextRenderer.MeasureText(e.Graphics, text.Substring(0, from), this.Font, this.Size, flags).Width;
+				int x = 2 + left + System.Windows.Forms.TextRenderer.MeasureText(e.Graphics, text.Substring(0, from), this.Font, this.Size, flags).Width;
 				System.Drawing.Rectangle selected = new System.Drawing.Rectangle(x, 2, System.Windows.Forms.TextRenderer.MeasureText(e.Graphics, text.Substring(from), this.Font, this.Size, flags).Width, this.Height - 4);
 				e.Graphics.FillRectangle(System.Drawing.SystemBrushes.Highlight, selected);
 				System.Windows.Forms.TextRenderer.DrawText(e.Graphics, text.Substring(from), this.Font, selected, System.Drawing.SystemColors.HighlightText, flags);

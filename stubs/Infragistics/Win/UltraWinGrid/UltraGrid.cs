@@ -443,15 +443,15 @@ namespace Infragistics.Win.UltraWinGrid
 				this.AfterSelectChange(this, e);
 		}
 
-		/// <summary>Raises InitializeRow for each row, each parent before its child rows.</summary>
-		private void InitializeRows(RowsCollection rows)
+		/// <summary>Raises InitializeRow for each row, and for the rows of its group-by rows; a row's child rows get theirs when they are first made.</summary>
+		internal void InitializeRows(RowsCollection rows)
 		{
 			foreach (UltraGridRow row in rows)
 			{
 				if (this.InitializeRow != null && !row.IsGroupByRow)
 					this.InitializeRow(this, new InitializeRowEventArgs(row, false));
-				foreach (RowsCollection childRows in row.ChildRowsCollections)
-					this.InitializeRows(childRows);
+				if (row.IsGroupByRow)
+					this.InitializeRows(((UltraGridGroupByRow)row).Rows);
 			}
 		}
 
@@ -1750,10 +1750,15 @@ namespace Infragistics.Win.UltraWinGrid
 			if (this.InitializeRow != null)
 				this.InitializeRow(this, new InitializeRowEventArgs(row, true));
 		}
-		/// <summary>Puts the layout's grid-wide settings back to their defaults (the stand-in resets the layout's Override).</summary>
+		/// <summary>Puts the layout's settings back to their defaults: the layout's Override, and each band's Override and header lines.</summary>
 		public void ResetDisplayLayout()
 		{
 			this.displayLayout.Override.Reset();
+			foreach (UltraGridBand band in this.displayLayout.Bands)
+			{
+				band.Override.Reset();
+				band.ColHeaderLines = 1;
+			}
 		}
 		// Editing, expansion, sorting and filtering by mouse and keyboard. A cell in edit mode has a plain
 		// text box (a drop-down list for a column whose value list has items) over it; Enter, Tab, the

@@ -64,7 +64,7 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 		}
 
-		/// <summary>The row's child rows, one collection per child band of its band.</summary>
+		/// <summary>The row's child rows, one collection per child band of its band; rows made here get InitializeRow.</summary>
 		internal IEnumerable<RowsCollection> ChildRowsCollections
 		{
 			get
@@ -83,6 +83,7 @@ namespace Infragistics.Win.UltraWinGrid
 					{
 						childRows = new RowsCollection(this.Grid, childBand, this, childBand.ChildProperty.GetValue(this.ListObject) as IList);
 						this.childRows.Add(childBand, childRows);
+						this.Grid.InitializeRows(childRows);
 					}
 					all.Add(childRows);
 				}

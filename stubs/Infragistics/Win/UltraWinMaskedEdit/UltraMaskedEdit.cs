@@ -117,7 +117,7 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 				try
 				{
 					string dateFormat = value is DateTime ? DateMask.ToFormat(this.InputMask) : null;
-					this.Text = dateFormat != null ? ((DateTime)value).ToString(dateFormat) : value is DateTime && this.EditAs == EditAsType.Time ? ((DateTime)value).ToLongTimeString() : this.Masked(value);
+					this.Text = dateFormat != null ? ((DateTime)value).ToString(dateFormat) : value is DateTime && this.EditAs == EditAsType.Time ? ((DateTime)value).ToLongTimeString() : Masked(MaskPlaces(this.InputMask), this.Prompt, value);
 				}
 				finally
 				{
@@ -200,11 +200,11 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 		/// character: # 9 n (a digit), A a (a letter or digit), ? (a letter), &amp; C (any character), or for a date mask the date format's
 		/// M d y h H m s t. A date mask's / and : are the culture's separators; {LOC} and the like take no place.
 		/// </summary>
-		private System.Collections.Generic.List<string> MaskPlaces()
+		internal static System.Collections.Generic.List<string> MaskPlaces(string inputMask)
 		{
 			System.Collections.Generic.List<string> places = new System.Collections.Generic.List<string>();
-			string format = DateMask.ToFormat(this.InputMask);
-			string mask = format ?? this.InputMask ?? string.Empty;
+			string format = DateMask.ToFormat(inputMask);
+			string mask = format ?? inputMask ?? string.Empty;
 			System.Globalization.DateTimeFormatInfo culture = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat;
 			for (int i = 0; i < mask.Length; i++)
 			{
@@ -231,16 +231,16 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 		/// text the literals after the place follow. False, leaving both, where the place doesn't take the character or the mask is full.
 		/// A date part takes only digits that can still make a day, month, hour, minute or second; the prompt character goes in any place.
 		/// </summary>
-		private bool Fill(System.Collections.Generic.List<string> places, ref string head, ref string tail, char c)
+		internal static bool Fill(System.Collections.Generic.List<string> places, char prompt, ref string head, ref string tail, char c)
 		{
 			// In a number's places (n), the literal typed after them (as the decimal point) moves the digits typed there right, up to it.
 			int point = places.IndexOf("\\" + c, head.Length);
-			if (point > 0 && c != this.Prompt && places[point - 1] == "n" && places.GetRange(head.Length, point - head.Length).TrueForAll(p => p == "n"))
+			if (point > 0 && c != prompt && places[point - 1] == "n" && places.GetRange(head.Length, point - head.Length).TrueForAll(p => p == "n"))
 			{
 				int start = point - 1;
 				while (start > 0 && places[start - 1] == "n")
 					start--;
-				string moved = head.Substring(0, start) + head.Substring(start).PadLeft(point - start, this.Prompt) + c;
+				string moved = head.Substring(0, start) + head.Substring(start).PadLeft(point - start, prompt) + c;
 				tail = tail.Length > moved.Length - head.Length ? tail.Substring(moved.Length - head.Length) : string.Empty;
 				head = moved;
 				return true;
@@ -259,7 +259,7 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 			string part = (head + literals).Substring(first) + c;
 			int max = "Mh".Contains(places[at]) ? 12 : places[at] == "d" ? 31 : places[at] == "H" ? 23 : "ms".Contains(places[at]) ? 59 : -1;
 			int number;
-			bool takes = c == this.Prompt
+			bool takes = c == prompt
 				|| (max >= 0 ? char.IsDigit(c) && int.TryParse(part.PadRight(last - first + 1, '0'), out number) && number <= max && (at < last || number >= ("Mdh".Contains(places[at]) ? 1 : 0))
 				: "#9ny".Contains(places[at]) ? char.IsDigit(c) : places[at] == "t" ? (at == first ? "AaPp" : "Mm").IndexOf(c) >= 0
 				: "Aa".Contains(places[at]) ? char.IsLetterOrDigit(c) : places[at] == "?" ? char.IsLetter(c) : true);
@@ -282,31 +282,34 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 		/// The value's text put into the mask's places as if typed (a number's whole part to the right of the mask's first digit places,
 		/// the prompt before it), the places left over showing the prompt.
 		/// </summary>
-		private string Masked(object value)
+		internal static string Masked(System.Collections.Generic.List<string> places, char prompt, object value)
 		{
 			string text = Convert.ToString(value);
-			System.Collections.Generic.List<string> places = this.MaskPlaces();
 			if (places.Count == 0)
 				return text;
 			int digits = 0;
 			while (digits < places.Count && "#9n".Contains(places[digits]))
 				digits++;
 			if (value != null && !(value is string) && value is IConvertible)
-				text = new string(this.Prompt, Math.Max(0, digits - (text.IndexOf('.') < 0 ? text.Length : text.IndexOf('.')))) + text;
+				text = new string(prompt, Math.Max(0, digits - (text.IndexOf('.') < 0 ? text.Length : text.IndexOf('.')))) + text;
 			string head = string.Empty, tail = string.Empty;
 			foreach (char c in text)
-				this.Fill(places, ref head, ref tail, c);
+				Fill(places, prompt, ref head, ref tail, c);
 			while (head.Length < places.Count)
-				if (!this.Fill(places, ref head, ref tail, this.Prompt))
+				if (!Fill(places, prompt, ref head, ref tail, prompt))
 					break;
 			return head;
 		}
 
-		/// <summary>A typed character goes into the mask (see Fill) in place of the selection; one that the mask doesn't take is refused.</summary>
+		/// <summary>
+		/// A typed character goes into the mask (see Fill) in place of the selection; one that the mask doesn't take is refused. With no
+		/// InputMask, EditAs UInteger takes digits only.
+		/// </summary>
 		protected override void OnKeyPress(KeyPressEventArgs e)
 		{
 			base.OnKeyPress(e);
-			System.Collections.Generic.List<string> places = this.MaskPlaces();
+			System.Collections.Generic.List<string> places = MaskPlaces(this.InputMask);
+			e.Handled |= places.Count == 0 && this.EditAs == EditAsType.UInteger && !char.IsControl(e.KeyChar) && !char.IsDigit(e.KeyChar);
 			if (e.Handled || places.Count == 0 || char.IsControl(e.KeyChar) || this.ReadOnly)
 				return;
 			e.Handled = true;
@@ -314,7 +317,7 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 			// Selected places before the rest of the text become prompts, so the rest keeps its places.
 			string head = this.Text.Substring(0, start);
 			string tail = end < this.Text.Length ? new string(this.Prompt, end - start) + this.Text.Substring(end) : string.Empty;
-			if (!this.Fill(places, ref head, ref tail, e.KeyChar))
+			if (!Fill(places, this.Prompt, ref head, ref tail, e.KeyChar))
 				return;
 			this.Text = head + tail;
 			this.SelectionStart = head.Length;

@@ -36,8 +36,19 @@ namespace Infragistics.Win.UltraWinSchedule
 		public object BindingListObject { get; internal set; }
 		public Appearance Appearance { get; set; }
 
-		/// <summary>How the appointment recurs; null when it does not.</summary>
-		public AppointmentRecurrence Recurrence { get; set; }
+		private AppointmentRecurrence recurrence;
+
+		/// <summary>How the appointment recurs; null when it does not. A bound appointment's row gets it in its RecurrenceMember field.</summary>
+		public AppointmentRecurrence Recurrence
+		{
+			get { return this.recurrence; }
+			set
+			{
+				this.recurrence = value;
+				if (this.BindingListObject != null && this.CalendarInfo != null)
+					this.CalendarInfo.DataBindingsForAppointments.WriteRecurrence(this);
+			}
+		}
 
 		/// <summary>For an occurrence of a recurring appointment, the appointment that recurs; else null.</summary>
 		public Appointment RecurringAppointmentRoot { get; set; }

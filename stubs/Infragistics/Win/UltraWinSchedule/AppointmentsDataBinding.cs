@@ -10,12 +10,14 @@ namespace Infragistics.Win.UltraWinSchedule
 	/// <summary>
 	/// Each row of the bound list becomes an appointment of the calendar (its member fields giving the subject, times,
 	/// owner ...), raising AppointmentDataInitialized; a row without valid times raises AppointmentDataError. The
-	/// appointments are made again when the binding, a member or the list changes (the stand-in writes nothing back).
+	/// appointments are made again when the binding, a member or the list changes (the stand-in writes back only an appointment's
+	/// recurrence).
 	/// </summary>
 	public class AppointmentsDataBinding
 	{
 		private readonly List<Appointment> bound = new List<Appointment>();
 		private IBindingList listWatched;
+		private bool writingRecurrence;
 		private string subjectMember, descriptionMember, startDateTimeMember, endDateTimeMember, allDayEventMember, ownerKeyMember;
 
 		public Control BindingContextControl { get; set; }
@@ -72,7 +74,46 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		private void OnListChanged(object sender, ListChangedEventArgs e)
 		{
-			this.Bind();
+			if (!this.writingRecurrence)
+				this.Bind();
+		}
+
+		/// <summary>Writes the bound appointment's recurrence (its pattern and range as they are now) to its row's RecurrenceMember
+		/// field, DBNull for none, keeping the appointments.</summary>
+		internal void WriteRecurrence(Appointment appointment)
+		{
+			PropertyDescriptor property = string.IsNullOrEmpty(this.RecurrenceMember) ? null : TypeDescriptor.GetProperties(appointment.BindingListObject).Find(this.RecurrenceMember, true);
+			if (property == null)
+				return;
+			object value = DBNull.Value;
+			AppointmentRecurrence recurrence = appointment.Recurrence;
+			if (recurrence != null)
+			{
+				System.IO.MemoryStream stream = new System.IO.MemoryStream();
+				System.IO.BinaryWriter writer = new System.IO.BinaryWriter(stream);
+				writer.Write((int)recurrence.PatternFrequency);
+				writer.Write(recurrence.PatternInterval);
+				writer.Write((int)recurrence.PatternDaysOfWeek);
+				writer.Write(recurrence.PatternDayOfMonth);
+				writer.Write(recurrence.PatternMonthOfYear);
+				writer.Write((int)recurrence.RangeLimit);
+				writer.Write(recurrence.RangeMaxOccurrences);
+				writer.Write(recurrence.RangeStartDate.Ticks);
+				writer.Write(recurrence.RangeEndDate.Ticks);
+				writer.Write(recurrence.OccurrenceStartTime.Ticks);
+				writer.Write(recurrence.OccurrenceDuration.Ticks);
+				writer.Flush();
+				value = stream.ToArray();
+			}
+			this.writingRecurrence = true;
+			try
+			{
+				property.SetValue(appointment.BindingListObject, value);
+			}
+			finally
+			{
+				this.writingRecurrence = false;
+			}
 		}
 
 		/// <summary>Makes the calendar's bound appointments again from the list's rows.</summary>

@@ -15,7 +15,25 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>The calendar the day belongs to, when it was had from one (its day of the week, week and month then come from it).</summary>
 		internal UltraCalendarInfo CalendarInfo { get; set; }
 
-		public bool Enabled { get; set; } = true;
+		private bool enabled = true;
+
+		/// <summary>Whether the user may select the day; a change redraws the calendar's views.</summary>
+		public bool Enabled
+		{
+			get { return this.enabled; }
+			set
+			{
+				this.enabled = value;
+				if (this.CalendarInfo != null)
+					this.CalendarInfo.OnViewChanged();
+			}
+		}
+
+		/// <summary>Whether the day is enabled and within its calendar's MinDate..MaxDate (the views grey the others and do not select them).</summary>
+		internal bool EnabledResolved
+		{
+			get { return this.Enabled && (this.CalendarInfo == null || (this.Date >= this.CalendarInfo.MinDate.Date && this.Date <= this.CalendarInfo.MaxDate.Date)); }
+		}
 
 		private bool selected;
 
@@ -70,7 +88,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		bool Infragistics.Shared.ISelectableItem.IsDraggable { get { return false; } }
-		bool Infragistics.Shared.ISelectableItem.IsSelectable { get { return this.Enabled; } }
+		bool Infragistics.Shared.ISelectableItem.IsSelectable { get { return this.EnabledResolved; } }
 		bool Infragistics.Shared.ISelectableItem.IsSelected { get { return this.Selected; } }
 		bool Infragistics.Shared.ISelectableItem.IsTabStop { get { return false; } }
 

@@ -13,6 +13,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			base.Format = DateTimePickerFormat.Custom;
 			// Until a Format is set the date shows as a short date.
 			this.CustomFormat = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern;
+			Infragistics.Win.UltraWinEditors.UltraDateTimeEditor.ShowCalendarDays(this);
 		}
 
 		public DateButtonsCollection DateButtons { get; } = new DateButtonsCollection();

@@ -238,9 +238,11 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>How many activities (appointments, notes) the user may select; the stand-in only keeps it.</summary>
 		public SelectType SelectTypeActivity { get; set; }
 
-		/// <summary>The earliest and latest dates the calendar offers.</summary>
-		public System.DateTime MinDate { get; set; } = System.DateTime.MinValue;
-		public System.DateTime MaxDate { get; set; } = System.DateTime.MaxValue;
+		private System.DateTime minDate = System.DateTime.MinValue, maxDate = System.DateTime.MaxValue;
+
+		/// <summary>The earliest and latest dates the calendar offers; the views grey the days outside them.</summary>
+		public System.DateTime MinDate { get { return this.minDate; } set { this.minDate = value; this.OnViewChanged(); } }
+		public System.DateTime MaxDate { get { return this.maxDate; } set { this.maxDate = value; this.OnViewChanged(); } }
 
 		/// <summary>The appointments that overlap the range from start to end.</summary>
 		public AppointmentsCollection GetAppointmentsInRange(System.DateTime start, System.DateTime end)

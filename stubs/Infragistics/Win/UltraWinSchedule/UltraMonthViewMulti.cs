@@ -3,8 +3,10 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public class UltraMonthViewMulti : UltraScheduleControlBase
 	{
-		/// <summary>How many months across and down the control shows.</summary>
-		public System.Drawing.Size MonthDimensions { get; set; }
+		private System.Drawing.Size monthDimensions;
+
+		/// <summary>How many months across and down the control shows; a change lays the months out again.</summary>
+		public System.Drawing.Size MonthDimensions { get { return this.monthDimensions; } set { this.monthDimensions = value; this.Relayout(); } }
 		public bool AllowDragScroll { get; set; }
 		/// <summary>The size of one month as shown (the stand-in draws none: its client size divided by MonthDimensions).</summary>
 		public System.Drawing.Size MonthDimensionsResolved
@@ -126,7 +128,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			if (manager == null)
 			{
 				// The control selects the clicked day itself (Ctrl adds it to the selection) and makes it the active day.
-				if (day == null || !day.Day.Enabled)
+				if (day == null || !day.Day.EnabledResolved)
 					return;
 				if ((System.Windows.Forms.Control.ModifierKeys & System.Windows.Forms.Keys.Control) == 0)
 					this.CalendarInfo.ClearSelectedDays(null);
@@ -306,7 +308,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.Relayout();
 		}
 
-		/// <summary>Draws the month captions, day-of-week names and day numbers (trailing and disabled days greyed).</summary>
+		/// <summary>Draws the month captions, day-of-week names and day numbers (trailing and disabled days, and those outside MinDate..MaxDate, greyed).</summary>
 		protected override void OnPaint(System.Windows.Forms.PaintEventArgs e)
 		{
 			base.OnPaint(e);
@@ -330,7 +332,7 @@ namespace Infragistics.Win.UltraWinSchedule
 						this.FillLook(g, day.Rect, look);
 					if (day != null && !day.IsTrailingDay && day.Day.Selected)
 						g.FillRectangle(System.Drawing.SystemBrushes.Highlight, day.Rect);
-					bool grey = day != null && (day.IsTrailingDay || !day.Day.Enabled);
+					bool grey = day != null && (day.IsTrailingDay || !day.Day.EnabledResolved);
 					System.Windows.Forms.TextRenderer.DrawText(g, text.Text, this.Font, text.Rect, grey ? System.Drawing.SystemColors.GrayText : day != null && !day.IsTrailingDay && day.Day.Selected ? System.Drawing.SystemColors.HighlightText : !look.ForeColor.IsEmpty ? look.ForeColor : this.ForeColor,
 						System.Windows.Forms.TextFormatFlags.HorizontalCenter | System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.SingleLine);
 				}

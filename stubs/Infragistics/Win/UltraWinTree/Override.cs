@@ -70,6 +70,14 @@ namespace Infragistics.Win.UltraWinTree
 			if (handler != null)
 				handler(this, EventArgs.Empty);
 		}
+
+		/// <summary>The appearance, whose changes draw the trees again.</summary>
+		private Appearance Watched(Appearance appearance)
+		{
+			if (appearance != null)
+				appearance.Changed += (sender, e) => this.OnSettingChanged();
+			return appearance;
+		}
 		public SortType Sort { get; set; }
 		/// <summary>Compares two nodes (UltraTreeNode) when the nodes are sorted (null: by their text).</summary>
 		public System.Collections.IComparer SortComparer { get; set; }
@@ -92,8 +100,8 @@ namespace Infragistics.Win.UltraWinTree
 
 		public Appearance ActiveNodeAppearance
 		{
-			get { return this.activeNodeAppearance ?? (this.activeNodeAppearance = new Appearance()); }
-			set { this.activeNodeAppearance = value; }
+			get { return this.activeNodeAppearance ?? (this.activeNodeAppearance = this.Watched(new Appearance())); }
+			set { this.activeNodeAppearance = this.Watched(value); }
 		}
 
 		private Appearance expandedNodeAppearance;
@@ -102,26 +110,26 @@ namespace Infragistics.Win.UltraWinTree
 
 		public Appearance ExpandedNodeAppearance
 		{
-			get { return this.expandedNodeAppearance ?? (this.expandedNodeAppearance = new Appearance()); }
-			set { this.expandedNodeAppearance = value; }
+			get { return this.expandedNodeAppearance ?? (this.expandedNodeAppearance = this.Watched(new Appearance())); }
+			set { this.expandedNodeAppearance = this.Watched(value); }
 		}
 
 		public Appearance HotTrackingNodeAppearance
 		{
-			get { return this.hotTrackingNodeAppearance ?? (this.hotTrackingNodeAppearance = new Appearance()); }
-			set { this.hotTrackingNodeAppearance = value; }
+			get { return this.hotTrackingNodeAppearance ?? (this.hotTrackingNodeAppearance = this.Watched(new Appearance())); }
+			set { this.hotTrackingNodeAppearance = this.Watched(value); }
 		}
 
 		public Appearance SelectedNodeAppearance
 		{
-			get { return this.selectedNodeAppearance ?? (this.selectedNodeAppearance = new Appearance()); }
-			set { this.selectedNodeAppearance = value; }
+			get { return this.selectedNodeAppearance ?? (this.selectedNodeAppearance = this.Watched(new Appearance())); }
+			set { this.selectedNodeAppearance = this.Watched(value); }
 		}
 
 		public Appearance NodeAppearance
 		{
-			get { return this.nodeAppearance ?? (this.nodeAppearance = new Appearance()); }
-			set { this.nodeAppearance = value; }
+			get { return this.nodeAppearance ?? (this.nodeAppearance = this.Watched(new Appearance())); }
+			set { this.nodeAppearance = this.Watched(value); }
 		}
 	}
 }

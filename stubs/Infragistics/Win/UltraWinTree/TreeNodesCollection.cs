@@ -76,12 +76,12 @@ namespace Infragistics.Win.UltraWinTree
 				this.Tree.Invalidate();
 		}
 
-		/// <summary>The order of the level by the Sort and SortComparer resolved for it; null where Default and None keep the order.</summary>
-		private static System.Comparison<UltraTreeNode> SortOrder(UltraTree tree, int level)
+		/// <summary>The order of these nodes (at the level) by the Sort and SortComparer resolved for them (this collection's override, the level's, the tree's); null where Default and None keep the order.</summary>
+		private System.Comparison<UltraTreeNode> SortOrder(UltraTree tree, int level)
 		{
-			Override levelOverride = tree.NodeLevelOverrides.Find(level);
-			SortType sort = levelOverride != null && levelOverride.Sort != SortType.Default ? levelOverride.Sort : tree.Override.Sort;
-			System.Collections.IComparer comparer = (levelOverride != null ? levelOverride.SortComparer : null) ?? tree.Override.SortComparer;
+			Override own = this.nodesOverride, levelOverride = tree.NodeLevelOverrides.Find(level);
+			SortType sort = own != null && own.Sort != SortType.Default ? own.Sort : levelOverride != null && levelOverride.Sort != SortType.Default ? levelOverride.Sort : tree.Override.Sort;
+			System.Collections.IComparer comparer = (own != null ? own.SortComparer : null) ?? (levelOverride != null ? levelOverride.SortComparer : null) ?? tree.Override.SortComparer;
 			if (sort != SortType.Ascending && sort != SortType.Descending)
 				return null;
 			bool descending = sort == SortType.Descending;

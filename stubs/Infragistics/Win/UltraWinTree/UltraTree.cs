@@ -993,7 +993,7 @@ namespace Infragistics.Win.UltraWinTree
 		}
 
 		/// <summary>What the node's label shows: in the free-form and Outlook Express views, a node with cell values shows its column set's visible cells (in the free-form view each after its column's caption unless the set's LabelPosition is None; formatted, a value list's text for its value); else its text.</summary>
-		private string GetLabelText(UltraTreeNode node)
+		internal string GetLabelText(UltraTreeNode node)
 		{
 			UltraTreeColumnSet columnSet = this.GetShownColumnSet(node);
 			if (columnSet == null)
@@ -1176,6 +1176,17 @@ namespace Infragistics.Win.UltraWinTree
 			}
 			string prefix = this.GetMaskPrefix(node);
 			return prefix.Length > 0 && !text.StartsWith(prefix, StringComparison.Ordinal) ? prefix + text : text;
+		}
+
+		/// <summary>The mask the owner of the node's masked (or date) editor gives the node, or null.</summary>
+		private string GetEditMask(UltraTreeNode node)
+		{
+			EmbeddableEditorBase editor = this.GetNodeEditor(node);
+			string mask = null;
+			UltraWinMaskedEdit.MaskMode dataMode, displayMode, clipMode;
+			if (editor is EditorWithMask && editor.DefaultOwner != null)
+				editor.DefaultOwner.GetMaskInfo(node, out mask, out dataMode, out displayMode, out clipMode);
+			return string.IsNullOrEmpty(mask) ? null : mask;
 		}
 
 		/// <summary>The literal characters at the start of the mask the node's editor owner gives (escaped characters taken as they are), when the display includes literals.</summary>
@@ -1520,7 +1531,7 @@ namespace Infragistics.Win.UltraWinTree
 			return this.ResolveSetting(node, o => o.LabelEdit, DefaultableBoolean.Default) == DefaultableBoolean.True;
 		}
 
-		// Label editing: a text box (a drop-down list for a value-list editor) over the label.
+		// Label editing: a text box (a drop-down list for a value-list editor, a date editor or masked edit control for a date or masked editor) over the label.
 		private Control labelEditor;
 		private UltraTreeNode editNode;
 		private ValueList editList;
@@ -1549,6 +1560,20 @@ namespace Infragistics.Win.UltraWinTree
 				combo.SelectedItem = this.GetDisplayText(node);
 				this.labelEditor = combo;
 			}
+			else if (editor is DateTimeEditor)
+			{
+				// A date editor edits in a date editor control: the owner's mask lays the date out, its drop-down calendar picks a date.
+				UltraWinEditors.UltraDateTimeEditor picker = new UltraWinEditors.UltraDateTimeEditor { MaskInput = this.GetEditMask(node), Font = this.Font };
+				DateTime date;
+				if (DateTime.TryParse(node.Text, out date))
+					picker.Value = date;
+				this.labelEditor = picker;
+			}
+			else if (this.GetEditMask(node) != null)
+			{
+				// A masked editor edits in a masked edit control: the owner's mask refuses what doesn't fit it.
+				this.labelEditor = new UltraWinMaskedEdit.UltraMaskedEdit { InputMask = this.GetEditMask(node), PromptChar = '_', Value = node.Text, BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle };
+			}
 			else
 			{
 				bool multiline = this.ResolveSetting(node, o => o.Multiline, DefaultableBoolean.Default) == DefaultableBoolean.True;
@@ -1557,7 +1582,11 @@ namespace Infragistics.Win.UltraWinTree
 			this.labelEditor.Font = this.Font;
 			this.labelEditor.Bounds = new Rectangle(label.X, label.Y, Math.Max(label.Width, 150), Math.Max(label.Height, this.labelEditor.PreferredSize.Height));
 			this.labelEditor.KeyDown += this.OnLabelEditorKeyDown;
-			this.labelEditor.LostFocus += this.OnLabelEditorLostFocus;
+			// A date picker loses the focus to its own drop-down calendar: its edit ends where the focus leaves it for another control.
+			if (this.labelEditor is DateTimePicker)
+				this.labelEditor.Leave += this.OnLabelEditorLostFocus;
+			else
+				this.labelEditor.LostFocus += this.OnLabelEditorLostFocus;
 			this.editNode = node;
 			this.Controls.Add(this.labelEditor);
 			this.labelEditor.Focus();
@@ -1574,6 +1603,7 @@ namespace Infragistics.Win.UltraWinTree
 			this.editNode = null;
 			this.labelEditor = null;
 			editorControl.LostFocus -= this.OnLabelEditorLostFocus;
+			editorControl.Leave -= this.OnLabelEditorLostFocus;
 			if (!cancel)
 			{
 				ComboBox combo = editorControl as ComboBox;
@@ -1587,7 +1617,9 @@ namespace Infragistics.Win.UltraWinTree
 				}
 				else
 				{
-					node.Text = editorControl.Text;
+					// A masked edit's text is taken without its prompts.
+					UltraWinMaskedEdit.UltraMaskedEdit masked = editorControl as UltraWinMaskedEdit.UltraMaskedEdit;
+					node.Text = masked != null ? masked.Text.Replace(masked.PromptChar.ToString(), string.Empty) : editorControl.Text;
 				}
 			}
 			this.Controls.Remove(editorControl);
