@@ -177,14 +177,19 @@ namespace Infragistics.Win.UltraWinGrid
 		protected override void OnHandleCreated(EventArgs e)
 		{
 			base.OnHandleCreated(e);
-			Infragistics.Win.UltraWinEditors.EditorButtonStrip.Show(this, this.ButtonsLeft, this.ButtonsRight, Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 17) + 1);
+			this.ShowEditorButtons();
 		}
 
 		protected override void OnFontChanged(EventArgs e)
 		{
 			base.OnFontChanged(e);
 			if (this.IsHandleCreated)
-				Infragistics.Win.UltraWinEditors.EditorButtonStrip.Show(this, this.ButtonsLeft, this.ButtonsRight, Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 17) + 1);
+				this.ShowEditorButtons();
+		}
+
+		private void ShowEditorButtons()
+		{
+			Infragistics.Win.UltraWinEditors.EditorButtonStrip.Show(this, this.ButtonsLeft, this.ButtonsRight, Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 17) + 1);
 		}
 
 		/// <summary>The value: with check boxes whose states make the value, the list of the checked rows' values.</summary>

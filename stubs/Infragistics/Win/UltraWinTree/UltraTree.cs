@@ -1552,6 +1552,7 @@ namespace Infragistics.Win.UltraWinTree
 			Rectangle label = this.GetLabelBounds(node);
 			EmbeddableEditorBase editor = this.GetNodeEditor(node);
 			this.editList = editor != null && editor.DefaultOwner != null ? editor.DefaultOwner.GetValueList(node) as ValueList : null;
+			string mask = this.GetEditMask(node);
 			if (this.editList != null)
 			{
 				ComboBox combo = new ComboBox { DropDownStyle = ComboBoxStyle.DropDownList };
@@ -1563,16 +1564,16 @@ namespace Infragistics.Win.UltraWinTree
 			else if (editor is DateTimeEditor)
 			{
 				// A date editor edits in a date editor control: the owner's mask lays the date out, its drop-down calendar picks a date.
-				UltraWinEditors.UltraDateTimeEditor picker = new UltraWinEditors.UltraDateTimeEditor { MaskInput = this.GetEditMask(node), Font = this.Font };
+				UltraWinEditors.UltraDateTimeEditor picker = new UltraWinEditors.UltraDateTimeEditor { MaskInput = mask, Font = this.Font };
 				DateTime date;
 				if (DateTime.TryParse(node.Text, out date))
 					picker.Value = date;
 				this.labelEditor = picker;
 			}
-			else if (this.GetEditMask(node) != null)
+			else if (mask != null)
 			{
 				// A masked editor edits in a masked edit control: the owner's mask refuses what doesn't fit it.
-				this.labelEditor = new UltraWinMaskedEdit.UltraMaskedEdit { InputMask = this.GetEditMask(node), PromptChar = '_', Value = node.Text, BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle };
+				this.labelEditor = new UltraWinMaskedEdit.UltraMaskedEdit { InputMask = mask, PromptChar = '_', Value = node.Text, BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle };
 			}
 			else
 			{
