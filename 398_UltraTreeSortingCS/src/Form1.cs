@@ -162,8 +162,8 @@ namespace UltraTree_Sorting_CS
         //Refresh the display of the tree.
         private void RefreshSortButton_Click(object sender, System.EventArgs e)
         {
-            // The direction handler only sets Override.Sort without calling RefreshSort, so this
-            // button re-applies the order on demand.
+            // Setting Override.Sort re-sorts the nodes at once; this button re-applies the order on
+            // demand.
             this.ultraTree1.RefreshSort();
         }
 

@@ -106,6 +106,19 @@ Public Class Form1Tests
         Assert.Equal("ItemRemoved|[-1] - Inbox|False", LoggedEvents().Last())
     End Sub
 
+    ''' <summary>Mail, whose properties the group grid shows, lists its items: a click on the fifth line under its header (24 pixels; lines 22) clicks the second added item.</summary>
+    <Fact>
+    Public Sub AddedItems_ShowInTheSelectedGroup_AndTakeClicks()
+        Click("cmdAddItem")
+        Click("cmdAddItem")
+        Assert.Equal("[4] - New Item", Find(Of ComboBox)("coItems").Text)
+        Application.DoEvents()
+
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Bar, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 40, 24 + 4 + 4 * 22 + 11, 0)})
+        Assert.Same(Bar.Groups(0).Items(4), Bar.ActiveItem)
+        Assert.Contains("ItemClick|[4] - New Item|False", LoggedEvents())
+    End Sub
+
     <Fact>
     Public Sub ClickingAGroupHeader_SelectsIt_UnlessSelectedGroupChangingIsCancelled()
         Bar.SelectedGroup = Bar.Groups(1)

@@ -178,6 +178,27 @@ Public Class MainFormTests
             End Sub)
     End Sub
 
+    ' The time field (EditAs Time) takes digits typed from its start into its time mask, over the time it shows.
+    <Fact>
+    Public Sub EditingControlButton_KeepsATimeTypedFromTheStartOfTheTimeField()
+        ShowDialogOf(Of EditingControlForm)("btnEditingControl",
+            Sub(f)
+                Dim grid = Find(Of UltraGrid)(f, "ultraGrid1")
+                Dim cell = grid.Rows(1).Cells("Next Appointment")
+                Dim day = DirectCast(cell.Value, Date).Date
+                Dim rect = Bounds(grid, "GetCellRect", cell)
+                PressAt(grid, New Point(rect.X + 5, rect.Y + 5))
+                Dim time = Find(Of Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit)(f, "umeTime")
+                time.Select(0, 0)
+                For Each c As Char In "143000"
+                    GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(time, New Object() {New KeyPressEventArgs(c)})
+                Next
+                Dim other = Bounds(grid, "GetCellRect", grid.Rows(2).Cells("Name"))
+                PressAt(grid, New Point(other.X + 5, other.Y + 5))
+                Assert.Equal(day.AddHours(14).AddMinutes(30), cell.Value)
+            End Sub)
+    End Sub
+
 End Class
 
 Public Class HostedControlsTests

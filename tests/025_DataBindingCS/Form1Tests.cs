@@ -208,6 +208,33 @@ namespace DataBindingCS.Tests
         }
 
         [Fact]
+        public void AnAppointmentSavedFromTheDayViewsDialog_GetsARow_AndDeletingItInTheViewRemovesTheRow()
+        {
+            DataTable table = this.Field<DataSet>("scheduleData").Tables["Appointments"];
+            EventHandler answer = null;
+            answer = (s, e) =>
+            {
+                Form dialog = Application.OpenForms.Cast<Form>().FirstOrDefault(f => f.Visible && f.Controls.ContainsKey("save"));
+                if (dialog == null)
+                    return;
+                Application.Idle -= answer;
+                dialog.Controls["subject"].Text = "Dentist";
+                ((Button)dialog.Controls["save"]).PerformClick();
+            };
+            Application.Idle += answer;
+            this.Calendar.DisplayAppointmentDialog(DateTime.Today.AddHours(9), DateTime.Today.AddHours(10), false);
+
+            Assert.Equal(201, this.Appointments.Rows.Count);
+            Assert.Equal("Dentist", table.Rows[200]["Subject"]);
+            Assert.Equal(DateTime.Today.AddHours(9), table.Rows[200]["StartDateTime"]);
+
+            this.Calendar.SelectedAppointments.Add(this.Calendar.Appointments[200]);
+            typeof(Control).GetMethod("OnKeyDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.Field<UltraDayView>("ultraDayView1"), new object[] { new KeyEventArgs(Keys.Delete) });
+            Assert.Equal(200, table.Rows.Count);
+            Assert.Equal(200, this.Appointments.Rows.Count);
+        }
+
+        [Fact]
         public void AnAppointmentRowWithoutTimes_CanBeMendedFromTheMessage()
         {
             DataTable table = this.Field<DataSet>("scheduleData").Tables["Appointments"];

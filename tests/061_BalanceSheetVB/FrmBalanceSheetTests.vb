@@ -163,6 +163,23 @@ Public Class FrmBalanceSheetTests
     End Sub
 
     <Fact>
+    Public Sub StartingBalanceClearedAndLeft_ShowsAgainTheBalanceTheFiguresUse()
+        Dim form As New frmBalanceSheet()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim box = form.uceStartingBalance
+            box.Value = 123.45D
+            box.Text = ""
+            GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, New Object() {EventArgs.Empty})
+            Assert.Equal("123.45", box.Text)
+            Assert.Equal(418.45D, CDec(form.ugBalanceSheet.Rows(0).Cells("Balance").Value))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TextThatIsNoAmountInAPaymentCell_ShowsTheGridsMessage_AndKeepsThePayment()
         Dim form As New frmBalanceSheet()
         Try

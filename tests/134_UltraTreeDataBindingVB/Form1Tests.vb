@@ -184,6 +184,35 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub SortingAfterBinding_OrdersTheCustomersAlreadyShown()
+        ' As Load does: the data set is bound first, then the root nodes are asked to sort ascending; here
+        ' the rows hold Zoe before Bob.
+        Using form = LoadedForm()
+            DirectCast(form.ultraTree1.DataSource, DataSet).Tables("Customers").Rows(0)("FirstName") = "Zoe"
+            form.ultraTree1.SetDataBinding(form.ultraTree1.DataSource, Nothing)
+            form.ultraTree1.Nodes.Override.Sort = SortType.Ascending
+            Assert.Equal({"Bob", "Zoe"}, form.ultraTree1.Nodes.Select(Function(n) n.Text).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceDetails_ShowAndSortByTheirProductNames()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim data = DirectCast(form.ultraTree1.DataSource, DataSet)
+            data.Tables("Products").Rows.Add(9, "Anvil", 5D)
+            data.Tables("InvoiceDetails").Rows.Add(9, 1, 9, 5D)
+            form.optBindTo.CheckedIndex = 3
+            Dim texts = form.ultraTree1.Nodes.Select(Function(n) n.Text).ToArray()
+            Assert.Equal({"Anvil", "Desk Lamp", "Desk Lamp", "Notebook", "Notebook", "Pen Set", "Pen Set"}, texts)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CheckBoxes_StandClearOfTheGroupBoxes()
         Using form As New Form1()
             For Each check In {form.chkAutoFitColumns, form.chkAlwaysShowBandNodes}

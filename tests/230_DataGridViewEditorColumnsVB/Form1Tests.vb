@@ -154,4 +154,46 @@ Public Class Form1Tests
         End Try
     End Sub
 
+    ' The option set and grid combo cells show their items' texts, and an item's text typed into a cell is written back as its value.
+    <Fact>
+    Public Sub OptionSetAndGridComboCells_ShowItemTexts_AndTakeATypedItemsValue()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Dim grid = Find(Of DataGridView)(form, "dataGridView1")
+            For Each name In {"UltraOptionSetEditorColumn", "UltraGridComboColumn"}
+                Dim cell = grid.Rows(0).Cells(name)
+                cell.Value = 0
+                Assert.Equal("A", cell.FormattedValue)
+                grid.CurrentCell = cell
+                grid.BeginEdit(True)
+                grid.EditingControl.Text = "C"
+                Assert.True(grid.EndEdit())
+                Assert.Equal(2, cell.Value)
+            Next
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    ' An amount that leaves places of "nnn.nn" to the prompt ("7.5") is written back as the amount.
+    <Fact>
+    Public Sub MaskCell_WritesBackAnAmountShorterThanTheMask()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Dim grid = Find(Of DataGridView)(form, "dataGridView1")
+            grid.CurrentCell = grid.Rows(0).Cells("UltraMaskEditorColumn")
+            grid.BeginEdit(True)
+            Dim onKeyPress = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            For Each c As Char In "7.5"
+                onKeyPress.Invoke(grid.EditingControl, New Object() {New KeyPressEventArgs(c)})
+            Next
+            Assert.True(grid.EndEdit())
+            Assert.Equal(7.5D, grid.Rows(0).Cells("UltraMaskEditorColumn").Value)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

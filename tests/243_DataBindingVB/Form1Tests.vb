@@ -112,6 +112,37 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub TabbingThroughASeriesRowWithoutEdits_SavesNothing_AndKeepsItsAppointment()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = form.AppointmentGrid
+            Dim errors As New List(Of String)
+            AddHandler grid.Error, Sub(s, e)
+                                       errors.Add(e.ErrorText)
+                                       e.Cancel = True
+                                   End Sub
+            Dim series = form.ultraCalendarInfo1.Appointments(0)
+            Dim keyDown = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            grid.ActiveCell = grid.Rows(0).Cells("Subject")
+            grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+            ' Tab goes to the cell's edit control while the cell is in edit mode (a check box cell is only active).
+            For i = 1 To grid.DisplayLayout.Bands(0).Columns.Count - 1
+                Dim target As Control = If(grid.ActiveCell.IsInEditMode, grid.Controls.Cast(Of Control)().Last(), grid)
+                keyDown.Invoke(target, New Object() {New KeyEventArgs(Keys.Tab)})
+            Next
+
+            Assert.Equal("AllProperties", grid.ActiveCell.Column.Key)
+            Assert.Empty(errors)
+            Assert.Same(series, form.ultraCalendarInfo1.Appointments(0))
+            Assert.NotNull(series.Recurrence)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SelectingAnAppointment_MovesTheGridToItsRow()
         Dim form As New Form1()
         Try

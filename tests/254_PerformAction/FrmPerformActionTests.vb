@@ -81,6 +81,8 @@ Public Class FrmPerformActionTests
                                        End If
                                    End Sub
             timer.Start()
+            ' Today is the active day at first: with none, the move needs one.
+            form.UltraCalendarInfo1.ActiveDay = Nothing
             Perform(form, "NextDay")
             Assert.Equal("PerformAction", message)
             Assert.Null(form.UltraCalendarInfo1.ActiveDay)

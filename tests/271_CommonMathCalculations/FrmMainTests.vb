@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports Infragistics.Win.FormattedLinkLabel
 Imports Infragistics.Win.UltraWinEditors
 Imports Xunit
@@ -36,6 +37,28 @@ Public Class FrmMainTests
             Assert.Equal("The number 61 is prime.", Compute(form, "txtIsPrime", 61, "btnIsPrime"))
             Assert.Equal("The number 49 is not prime.", Compute(form, "txtIsPrime", 49, "btnIsPrime"))
             Assert.Equal("The number 1 is not prime.", Compute(form, "txtIsPrime", 1, "btnIsPrime"))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    ' The "{double:-9.4}" mask takes a sign, nine whole and four fraction digits: a number typed into it is the one computed.
+    <Fact>
+    Public Sub AbsoluteValue_TypedIntoItsNumberMask_IsComputed()
+        Dim form As New Global.CommonMathCalculations.frmMain()
+        Try
+            form.Show()
+            Dim editor = DirectCast(form.Controls.Find("txtAbsoluteValue", True).Single(), UltraNumericEditor)
+            Dim box = editor.Controls.OfType(Of TextBox)().Single()
+            box.SelectAll()
+            ' Each character reaches the editor's box as the keyboard sends it (WM_CHAR).
+            For Each c In "-42.125"
+                GetType(TextBox).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, New Object() {Message.Create(box.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+            Next
+            GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(editor, New Object() {EventArgs.Empty})
+            Assert.Equal("-42.1250", editor.Text)
+            DirectCast(form.Controls.Find("btnComputeAbsolute", True).Single(), Button).PerformClick()
+            Assert.Equal("The absolute value of -42.125 is 42.125.", CStr(DirectCast(form.Controls.Find("lblComputedResult", True).Single(), UltraFormattedLinkLabel).Value))
         Finally
             form.Close()
         End Try

@@ -1510,6 +1510,52 @@ Public Class FormsBTests
     End Sub
 
     <Fact>
+    Public Sub ExtendedMatchingShowsLastNameAsTheFirstColumn()
+        Dim f As New frmExtendedMatching()
+        Try
+            f.Show()
+            Dim columns As ColumnsCollection = Grid(f, "gridSearch").DisplayLayout.Bands(0).Columns
+            Dim lastName As Rectangle = columns("LastName").Header.GetUIElement().Rect
+            ' The other columns keep their order after it.
+            Assert.True(lastName.Right <= columns("ID").Header.GetUIElement().Rect.X)
+            Assert.True(columns("ID").Header.GetUIElement().Rect.Right <= columns("FirstName").Header.GetUIElement().Rect.X)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LimitToListArrowListsTheStates_AndATextNotInTheListIsLogged()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            explorer.Show()
+            Dim form As frm51MiscFeatures = CType(OpenFromExplorer(explorer, "MiscFeatures51"), frm51MiscFeatures)
+            form.ultraTabControl_Main.SelectedTab = form.ultraTabControl_Main.Tabs.Cast(Of Infragistics.Win.UltraWinTabControl.UltraTab)().First(Function(t) t.TabPage Is form.ultraTabPage_Main_LimitToList)
+            Dim combo As UltraCombo = form.ultraComboLimitToList
+            ' A click on the arrow drops the states' names down; a click on one picks it.
+            Invoke(combo, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, combo.Width - 5, 5, 0))
+            Dim drop As ToolStripDropDown = CType(combo.GetType.GetField("listMenu", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(combo), ToolStripDropDown)
+            Dim list As ListBox = CType(CType(drop.Items(0), ToolStripControlHost).Control, ListBox)
+            Assert.True(combo.IsDroppedDown)
+            ' Texas is further down: the list scrolls to it.
+            list.TopIndex = list.Items.IndexOf("Texas")
+            Dim texas As Rectangle = list.GetItemRectangle(list.Items.IndexOf("Texas"))
+            Invoke(list, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, texas.X + 5, texas.Y + 2, 0))
+            Assert.Equal("Texas", combo.Text)
+            Assert.Equal("TX", combo.Value)
+            Assert.False(combo.IsDroppedDown)
+            ' A state that is not in the list, as the combo is left, raises ItemNotInList, which the log shows.
+            combo.Text = "Zzzland"
+            Dim validating As New System.ComponentModel.CancelEventArgs()
+            Invoke(combo, "OnValidating", validating)
+            Assert.Contains(Global.My.Resources.Resources.Frm51MiscFeatures_ItemNotInListFired, form.ultraTextEditorLimitToList_EventLog.Text)
+            Assert.True(validating.Cancel)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub RowLayoutGroupsShowsTheEmployeesInTheirGroups()
         Dim f As New frmRowLayoutGroups()
         Try

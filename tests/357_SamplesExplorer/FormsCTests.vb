@@ -519,4 +519,20 @@ Public Class FormsCTests
         End Try
     End Sub
 
+    ' frm51MiscFeatures: the Combo Buttons tab, shown as the form opens, is set up at once: its combo lists the states.
+    <Fact>
+    Public Sub MiscFeatures51_OpensOnTheComboButtonsTabWithItsComboBound()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim shown As New List(Of String)
+            Dim form As frm51MiscFeatures = OpenSample(Of frm51MiscFeatures)(explorer, "MiscFeatures51", shown)
+            Assert.Empty(shown)
+            Assert.Same(form.ultraTabPage_Main_ComboButtons, form.ultraTabControl_Main.SelectedTab.TabPage)
+            Assert.NotNull(form.ultraComboCustomButtons.DataSource)
+            Assert.Equal(48, form.ultraComboCustomButtons.Rows.Count)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
 End Class

@@ -1,5 +1,6 @@
 Imports System.Linq
 Imports System.Windows.Forms
+Imports Infragistics.Win.UltraWinEditors
 Imports Infragistics.Win.UltraWinGrid
 Imports SamplesExplorer
 Imports Xunit
@@ -122,6 +123,28 @@ Public Class FormsDTests
             Assert.NotEqual(oneStyle, two.DisplayLayout.RowConnectorStyle)
             Field(Of Button)(form, "cmdSwap").PerformClick()
             Assert.Equal(oneStyle, two.DisplayLayout.RowConnectorStyle)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' Add Row: the spacing editor's "{double:-2.0:c}" mask (a sign and two digits) shows the number, and a number typed into it is the grid's spacing.
+    <Fact>
+    Public Sub AddRow_SpacingTypedIntoTheNumberMask_SetsTheGridsSpacing()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmAddRow = OpenSample(Of frmAddRow)(explorer, "AddRow", New List(Of String))
+            Dim editor As UltraNumericEditor = Field(Of UltraNumericEditor)(form, "ultraNumericEditorAddRowSpacingBefore")
+            Assert.Equal("0", editor.Text)
+            Dim box As TextBox = editor.Controls.OfType(Of TextBox)().Single()
+            box.SelectAll()
+            ' Each character reaches the editor's box as the keyboard sends it (WM_CHAR).
+            For Each c As Char In "15"
+                GetType(TextBox).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(box, New Object() {Message.Create(box.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+            Next
+            Invoke(editor, "OnLeave", EventArgs.Empty)
+            Assert.Equal("15", editor.Text)
+            Assert.Equal(15, Field(Of UltraGrid)(form, "UltraGrid1").DisplayLayout.Override.TemplateAddRowSpacingBefore)
         Finally
             explorer.Dispose()
         End Try

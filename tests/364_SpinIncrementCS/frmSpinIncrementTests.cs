@@ -125,6 +125,28 @@ namespace SpinIncrement_CS.Tests
         }
 
         [Fact]
+        public void MaskedEdit_StartsWithinItsMaximum_AndAMonthTypedOverShowsTheValueAgainOnTab()
+        {
+            Run(form =>
+            {
+                UltraMaskedEdit maskedEdit = Field<UltraMaskedEdit>(form, "ultraMaskedEdit1");
+                Assert.Equal(new DateTime(2010, 8, 15), maskedEdit.Value);
+                DateTime date = new DateTime(2005, 5, 15, 10, 30, 0);
+                maskedEdit.Value = date;
+                maskedEdit.Focus();
+                maskedEdit.Select(0, 0);
+                // 1 over the month's 0 leaves no room for 3, 4 or 5 after it (no 13th, 14th or 15th month).
+                MethodInfo keyPress = typeof(Control).GetMethod("OnKeyPress", BindingFlags.Instance | BindingFlags.NonPublic);
+                foreach (char c in "1345")
+                    keyPress.Invoke(maskedEdit, new object[] { new KeyPressEventArgs(c) });
+                form.SelectNextControl(maskedEdit, true, true, true, true);
+                Application.DoEvents();
+                Assert.Equal(date, maskedEdit.Value);
+                Assert.Equal(date.ToString("MM/dd/yyyy hh:mm:ss tt"), maskedEdit.Text);
+            });
+        }
+
+        [Fact]
         public void DateTimeEditor_TypedMonthPastMaxDate_IsHeldThereWithoutAnException()
         {
             Run(form =>

@@ -184,11 +184,13 @@ public class MainDialogTests
 			manager.ShowToolTips = false;
 			manager.TabGroupSettings.TabHeight = 30;
 			manager.TabSettings.TabWidth = 80;
+			manager.TabSettings.ActiveTabAppearance.BackColor = Color.Yellow;
 			Click(form, "Reset Settings");
 			Assert.Equal(10, manager.MaxTabGroups);
 			Assert.True(manager.ShowToolTips);
 			Assert.Equal(0, manager.TabGroupSettings.TabHeight);
 			Assert.Equal(0, manager.TabSettings.TabWidth);
+			Assert.True(manager.TabSettings.ActiveTabAppearance.BackColor.IsEmpty);
 			Assert.Equal(6, manager.TabGroups[0].Tabs.Count);
 		});
 	}
@@ -273,6 +275,35 @@ public class MainDialogTests
 			Assert.Equal("New Document 5", manager.HiddenTabs.Single().Form.Text);
 			// The restored documents are not counted: the next new one is number 1 again.
 			Assert.Equal(0, second.DocumentCount);
+		}
+		finally
+		{
+			second.Close();
+			second.Dispose();
+			File.Delete(SettingsFile);
+		}
+	}
+
+	[Fact]
+	public void SavedLayout_RestoresTheTabGroupsAndTheirOrientation()
+	{
+		File.Delete(SettingsFile);
+		MainDialog first = new MainDialog();
+		first.Show();
+		Application.DoEvents();
+		Click(first, "New Vertical Tab Group");
+		string moved = Field<UltraTabbedMdiManager>(first, "ultraTabbedMdiManager1").TabGroups[1].Tabs.Single().Form.Text;
+		first.Close();
+		MainDialog second = new MainDialog();
+		try
+		{
+			second.Show();
+			Application.DoEvents();
+			UltraTabbedMdiManager manager = Field<UltraTabbedMdiManager>(second, "ultraTabbedMdiManager1");
+			Assert.Equal(Orientation.Vertical, manager.Orientation);
+			Assert.Equal(2, manager.TabGroups.Count);
+			Assert.Equal(5, manager.TabGroups[0].Tabs.Count);
+			Assert.Equal(moved, manager.TabGroups[1].Tabs.Single().Form.Text);
 		}
 		finally
 		{

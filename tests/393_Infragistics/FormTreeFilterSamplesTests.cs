@@ -180,4 +180,16 @@ public class FormTreeFilterSamplesTests : IDisposable
         Find<CheckBox>("checkBoxSmallIndentCreationFilter").Checked = true;
         Assert.Null(tree.UIElement.GetDescendant(typeof(PreNodeAreaUIElement)));
     }
+
+    [Fact]
+    public void SmallIndentFilter_PutsTheNodesOfEveryLevelFivePixelsIn()
+    {
+        var tabs = Find<UltraTabControl>("tabControlCreation");
+        tabs.SelectedTab = tabs.Tabs["creationSmallIndent"];
+        var tree = Find<UltraTree>("treeCreationSmallIndent");
+        Find<CheckBox>("checkBoxSmallIndentCreationFilter").Checked = true;
+        var rows = tree.UIElement.GetDescendant(typeof(NodeClientAreaUIElement)).ChildElements.Cast<UIElement>().ToList();
+        Assert.Contains(rows, r => ((UltraTreeNode)r.GetContext(typeof(UltraTreeNode))).Level == 3);
+        Assert.All(rows, r => Assert.Equal(5, r.GetDescendant(typeof(NodeSelectableAreaUIElement)).Rect.X));
+    }
 }

@@ -64,10 +64,8 @@ namespace UltraTree_Sorting_CS.Tests
                 int[] lengths = Texts(level1).Select(t => t.Length).ToArray();
                 Assert.Equal(lengths.OrderBy(l => l).ToArray(), lengths);
 
-                // The direction alone doesn't re-sort; the button does.
+                // The direction re-sorts the nodes at once.
                 direction.SelectedItem = SortType.Descending;
-                Assert.Equal(lengths, Texts(level1).Select(t => t.Length).ToArray());
-                Member<Button>(form, "RefreshSortButton").PerformClick();
                 Assert.Equal(lengths.OrderByDescending(l => l).ToArray(), Texts(level1).Select(t => t.Length).ToArray());
             }
             finally

@@ -184,6 +184,43 @@ namespace UltraWinSchedule_Outlook_CS.Tests
         }
 
         [Fact]
+        public void RecurrenceButtonOfTheAppointmentDialog_MakesTheNewAppointmentASeries()
+        {
+            WithForm(form =>
+            {
+                UltraCalendarInfo info = Info(form);
+                ClickTool(form, "AddAppointment");
+                Appointment appointment = info.Appointments.Cast<Appointment>().Single();
+                WhenShown<RecurrenceDialog2007>(dialog =>
+                {
+                    ((RadioButton)Find(dialog, "weekly")).Checked = true;
+                    foreach (string day in Enum.GetNames(typeof(System.DayOfWeek)))
+                        ((CheckBox)Find(dialog, day)).Checked = day == "Monday" || day == "Wednesday" || day == "Friday";
+                    ((RadioButton)Find(dialog, "endAfter")).Checked = true;
+                    ((NumericUpDown)Find(dialog, "occurrences")).Value = 6;
+                    ((Button)Find(dialog, "OK")).PerformClick();
+                });
+                EventHandler idle = null;
+                idle = (s, e) =>
+                {
+                    Form dialog = Application.OpenForms.Cast<Form>().FirstOrDefault(f => f.Visible && f.Controls.ContainsKey("recurrence"));
+                    if (dialog == null)
+                        return;
+                    Application.Idle -= idle;
+                    ((Button)Find(dialog, "recurrence")).PerformClick();
+                    ((Button)Find(dialog, "save")).PerformClick();
+                };
+                Application.Idle += idle;
+
+                info.DisplayAppointmentDialog(appointment);
+
+                Assert.Equal(RecurrencePatternDaysOfWeek.Monday | RecurrencePatternDaysOfWeek.Wednesday | RecurrencePatternDaysOfWeek.Friday, appointment.Recurrence.PatternDaysOfWeek);
+                Assert.Equal(RecurrenceRangeLimit.LimitByNumberOfOccurrences, appointment.Recurrence.RangeLimit);
+                Assert.Equal(6, appointment.Recurrence.RangeMaxOccurrences);
+            });
+        }
+
+        [Fact]
         public void ViewStyleMenu_SwitchesBetweenHeaderLabelAndNavigator()
         {
             Office2007ColorScheme before = Office2007ColorTable.ColorScheme;

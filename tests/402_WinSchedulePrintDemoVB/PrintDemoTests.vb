@@ -130,6 +130,19 @@ Public Class PrintDemoTests
     End Sub
 
     <Fact>
+    Public Sub NewAppointment_BeforeADateIsClicked_OpensTheDialogOnToday()
+        Run(Sub(main, child)
+                Dim asked As Appointment = Nothing
+                AddHandler child.CalendarInfo.BeforeDisplayAppointmentDialog, Sub(s, e)
+                                                                                  asked = e.Appointment
+                                                                                  e.Cancel = True
+                                                                              End Sub
+                ClickTool(child, "ActionAddAppointment")
+                Assert.Equal(Date.Today, asked.StartDateTime.Date)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ExitTool_ClosesTheProgram()
         Dim form As New MainDialog()
         form.Show()

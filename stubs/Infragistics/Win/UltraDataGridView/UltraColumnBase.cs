@@ -20,6 +20,12 @@ namespace Infragistics.Win.UltraDataGridView
 			this.AutoSizeMode = DataGridViewAutoSizeColumnMode.None;
 		}
 
+		/// <summary>The items whose texts the cells show in place of their values (none: the cells show their values).</summary>
+		internal virtual IValueList ItemList
+		{
+			get { return null; }
+		}
+
 		public UIElementButtonStyle ButtonStyle { get; set; }
 		public bool FlatMode { get; set; }
 		public bool SupportsThemes { get; set; }

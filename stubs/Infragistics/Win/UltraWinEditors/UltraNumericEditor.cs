@@ -171,13 +171,19 @@ namespace Infragistics.Win.UltraWinEditors
 
 		private string maskInput;
 
-		/// <summary>The mask of the text (see UpdateEditText): setting it shows the value in it.</summary>
+		/// <summary>The mask of the text (see UpdateEditText): setting it shows the value in it, with as many decimals as the mask has digit places after its point.</summary>
 		public string MaskInput
 		{
 			get { return this.maskInput; }
 			set
 			{
 				this.maskInput = value;
+				System.Collections.Generic.List<string> places = this.Places;
+				int point = places.IndexOf("\\."), decimals = 0;
+				while (point >= 0 && point + decimals + 1 < places.Count && "#9n".Contains(places[point + decimals + 1]))
+					decimals++;
+				if (point >= 0)
+					this.DecimalPlaces = decimals;
 				this.UpdateEditText();
 			}
 		}

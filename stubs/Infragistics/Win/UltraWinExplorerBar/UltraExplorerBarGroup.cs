@@ -78,14 +78,18 @@ namespace Infragistics.Win.UltraWinExplorerBar
 				}
 				return this.container;
 			}
-			set { this.container = value; }
+			set { this.container = value; this.containerAssigned = value != null; }
 		}
+
+		/// <summary>Whether the caller gave the group its container (a made one counts once it holds controls).</summary>
+		private bool containerAssigned;
 		public bool Expanded { get; set; } = true;
 
-		/// <summary>Whether the group's container was made (a group without one shows its items).</summary>
+		/// <summary>Whether the group shows its container: one given to it, or one made on use that holds controls. A container
+		/// only made by reading Container (a property grid reads it) and left empty leaves the group showing its items.</summary>
 		internal bool HasContainer
 		{
-			get { return this.container != null; }
+			get { return this.container != null && (this.containerAssigned || this.container.Controls.Count > 0); }
 		}
 		public UltraExplorerBarItemsCollection Items { get; } = new UltraExplorerBarItemsCollection();
 		public UltraExplorerBarItemSettings ItemSettings { get; } = new UltraExplorerBarItemSettings();

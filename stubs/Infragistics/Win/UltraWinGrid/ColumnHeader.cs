@@ -1,9 +1,43 @@
 // Stand-in for the vendor control library (not its code): the header of a grid column.
+using System.Linq;
+
 namespace Infragistics.Win.UltraWinGrid
 {
 	public class ColumnHeader : HeaderBase
 	{
-		public int VisiblePosition { get; set; }
+		private int visiblePosition;
+
+		/// <summary>
+		/// The column's place among its band's columns (in a group layout, among its group's columns). Setting it on a column of a band
+		/// puts the column at that place; the columns at and after it that would share a place with it move one place on each.
+		/// </summary>
+		public int VisiblePosition
+		{
+			get { return this.visiblePosition; }
+			set
+			{
+				this.visiblePosition = value;
+				UltraGridBand band = this.Band;
+				if (band == null || band.Columns.IndexOf(this.Column) < 0)
+					return;
+				UltraGridGroup group = UltraGrid.GroupOf(this.Column);
+				int taken = value;
+				foreach (UltraGridColumn other in band.Columns.Where(c => c != this.Column && UltraGrid.GroupOf(c) == group && c.Header.visiblePosition >= value).OrderBy(c => c.Header.visiblePosition).ThenBy(c => c.Index).ToList())
+				{
+					if (other.Header.visiblePosition > taken)
+						break;
+					other.Header.visiblePosition = ++taken;
+				}
+				if (band.Layout != null && band.Layout.Grid != null)
+					band.Layout.Grid.Invalidate();
+			}
+		}
+
+		/// <summary>Keeps the position as it is given (a position inside a group of the band's Groups, a saved layout's), moving no other column.</summary>
+		internal void SetVisiblePosition(int value)
+		{
+			this.visiblePosition = value;
+		}
 
 		/// <summary>Whether the grid's selection holds the column.</summary>
 		public bool Selected

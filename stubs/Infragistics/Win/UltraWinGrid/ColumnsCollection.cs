@@ -28,17 +28,29 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
+		/// <summary>A column made for a field goes after the band's columns (in visible position too).</summary>
 		internal void Add(UltraGridColumn column)
 		{
+			column.Header.SetVisiblePosition(this.NextVisiblePosition());
 			this.columns.Add(column);
 		}
 
-		/// <summary>Adds an unbound column; its cells keep the values set on them.</summary>
+		/// <summary>Adds an unbound column after the band's columns; its cells keep the values set on them.</summary>
 		public UltraGridColumn Add(string key)
 		{
 			UltraGridColumn column = new UltraGridColumn(this.Band, key, null);
+			column.Header.SetVisiblePosition(this.NextVisiblePosition());
 			this.columns.Add(column);
 			return column;
+		}
+
+		/// <summary>The visible position after the last column's.</summary>
+		private int NextVisiblePosition()
+		{
+			int next = 0;
+			foreach (UltraGridColumn column in this.columns)
+				next = System.Math.Max(next, column.Header.VisiblePosition + 1);
+			return next;
 		}
 
 		/// <summary>Adds an unbound column with the key and the header caption.</summary>

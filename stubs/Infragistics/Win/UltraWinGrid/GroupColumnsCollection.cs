@@ -20,7 +20,7 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			this.columns.Remove(column);
 			this.columns.Add(column);
-			column.Header.VisiblePosition = visiblePosition;
+			column.Header.SetVisiblePosition(visiblePosition);
 		}
 
 		public int Count

@@ -21,7 +21,7 @@ namespace Infragistics.Win.UltraWinGrid
 				this.typedLength = typed;
 				UltraGridRow match = null;
 				foreach (UltraGridRow row in this.Rows)
-					if (match == null && string.Equals(Convert.ToString(ItemMember(row.ListObject, this.DisplayMember)), text, StringComparison.CurrentCultureIgnoreCase))
+					if (match == null && string.Equals(Convert.ToString(RowMember(row, this.DisplayMember)), text, StringComparison.CurrentCultureIgnoreCase))
 						match = row;
 				this.Text = text;
 				if (match != null)
@@ -109,7 +109,7 @@ namespace Infragistics.Win.UltraWinGrid
 				System.Collections.ArrayList values = new System.Collections.ArrayList();
 				for (int i = 0; i < this.Rows.Count; i++)
 					if (this.GetCheckState(i) == System.Windows.Forms.CheckState.Checked)
-						values.Add(!string.IsNullOrEmpty(this.ValueMember) && this.Rows[i].Band.Columns.Exists(this.ValueMember) ? this.Rows[i].Cells[this.ValueMember].Value : ItemMember(this.Rows[i].ListObject, this.ValueMember));
+						values.Add(RowMember(this.Rows[i], this.ValueMember));
 				return values;
 			}
 		}
@@ -205,11 +205,11 @@ namespace Infragistics.Win.UltraWinGrid
 				// An enum value also finds the item that is its name (a list of the enum's names).
 				this.selectedRow = null;
 				foreach (UltraGridRow row in this.Rows)
-					if (object.Equals(ItemMember(row.ListObject, this.ValueMember), value)
-						|| (value is Enum && ItemMember(row.ListObject, this.ValueMember) is string && (string)ItemMember(row.ListObject, this.ValueMember) == value.ToString()))
+					if (object.Equals(RowMember(row, this.ValueMember), value)
+						|| (value is Enum && RowMember(row, this.ValueMember) is string && (string)RowMember(row, this.ValueMember) == value.ToString()))
 					{
 						this.selectedRow = row;
-						this.Text = Convert.ToString(ItemMember(row.ListObject, this.DisplayMember));
+						this.Text = Convert.ToString(RowMember(row, this.DisplayMember));
 						break;
 					}
 				// No value (DBNull too) empties the text.
@@ -257,14 +257,19 @@ namespace Infragistics.Win.UltraWinGrid
 					this.Value = null;
 					return;
 				}
-				// The row's cells where its band has the members (a data source's rows), else the list object's members.
-				this.Value = !string.IsNullOrEmpty(this.ValueMember) && value.Band.Columns.Exists(this.ValueMember) ? value.Cells[this.ValueMember].Value : ItemMember(value.ListObject, this.ValueMember);
+				this.Value = RowMember(value, this.ValueMember);
 				this.selectedRow = value;
 				this.Text = this.RowText(value);
 				// Selecting a row (as picking it from the list does) raises RowSelected.
 				if (this.RowSelected != null)
 					this.RowSelected(this, new RowSelectedEventArgs { Row = value });
 			}
+		}
+
+		/// <summary>The row's member of that name: its cell where its band has the column (a data source's rows), else the list object's member.</summary>
+		private static object RowMember(UltraGridRow row, string member)
+		{
+			return !string.IsNullOrEmpty(member) && row.Band.Columns.Exists(member) ? row.Cells[member].Value : ItemMember(row.ListObject, member);
 		}
 
 		/// <summary>The item's member of that name (the item itself when no member is named).</summary>
@@ -292,7 +297,7 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			System.Collections.Generic.List<string> texts = new System.Collections.Generic.List<string>();
 			foreach (UltraGridRow row in this.Rows)
-				texts.Add(Convert.ToString(ItemMember(row.ListObject, this.DisplayMember)));
+				texts.Add(Convert.ToString(RowMember(row, this.DisplayMember)));
 			return texts;
 		}
 
@@ -454,20 +459,52 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		/// <summary>The list shown dropped down (null while it is closed).</summary>
-		private System.Windows.Forms.ContextMenuStrip listMenu;
+		private System.Windows.Forms.ToolStripDropDown listMenu;
 
-		/// <summary>Drops the list of the rows' display texts down under the combo; picking one selects its row.</summary>
+		/// <summary>
+		/// Drops the list of the rows' display texts down under the combo, MaxDropDownItems rows high (8 where it is not set) with a
+		/// scroll bar for the others; picking one (a click, or Enter) selects its row.
+		/// </summary>
 		private void ShowList()
 		{
-			System.Windows.Forms.ContextMenuStrip menu = new System.Windows.Forms.ContextMenuStrip();
+			System.Windows.Forms.ToolStripDropDown menu;
 			if (!string.IsNullOrEmpty(this.CheckedListSettings.CheckStateMember))
-				this.AddCheckItems(menu);
+			{
+				System.Windows.Forms.ContextMenuStrip checks = new System.Windows.Forms.ContextMenuStrip();
+				this.AddCheckItems(checks);
+				menu = checks;
+			}
 			else
+			{
+				System.Windows.Forms.ListBox list = new System.Windows.Forms.ListBox { IntegralHeight = false, Font = this.Font, BackColor = System.Drawing.SystemColors.Window };
 				foreach (UltraGridRow row in this.Rows)
 				{
-					UltraGridRow picked = row;
-					menu.Items.Add(Convert.ToString(ItemMember(row.ListObject, this.DisplayMember)), null, (sender, args) => { this.SelectedRow = picked; this.Invalidate(); this.PerformAction(UltraComboAction.CloseDropdown); });
+					list.Items.Add(this.RowText(row));
+					if (row == this.selectedRow)
+						list.SelectedIndex = list.Items.Count - 1;
 				}
+				int rows = Math.Max(1, Math.Min(this.Rows.Count, this.MaxDropDownItems > 0 ? this.MaxDropDownItems : 8));
+				list.Size = new System.Drawing.Size(Math.Max(this.Width, this.DropDownWidth), rows * list.ItemHeight + 4);
+				menu = new System.Windows.Forms.ToolStripDropDown { Padding = System.Windows.Forms.Padding.Empty };
+				menu.Items.Add(new System.Windows.Forms.ToolStripControlHost(list) { Margin = System.Windows.Forms.Padding.Empty, Padding = System.Windows.Forms.Padding.Empty, AutoSize = false, Size = list.Size });
+				Action<int> pick = index =>
+				{
+					if (index >= 0 && index < this.Rows.Count)
+					{
+						this.SelectedRow = this.Rows[index];
+						this.Invalidate();
+					}
+					this.PerformAction(UltraComboAction.CloseDropdown);
+				};
+				list.MouseClick += (sender, args) => pick(list.IndexFromPoint(args.Location));
+				list.KeyDown += (sender, args) =>
+				{
+					if (args.KeyCode == System.Windows.Forms.Keys.Enter)
+						pick(list.SelectedIndex);
+					else if (args.KeyCode == System.Windows.Forms.Keys.Escape)
+						this.PerformAction(UltraComboAction.CloseDropdown);
+				};
+			}
 			// The list is dropped down while the menu shows; its closing (after a pick, or dismissed) raises AfterCloseUp.
 			menu.Closed += (sender, args) =>
 			{
@@ -500,7 +537,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private string RowText(UltraGridRow row)
 		{
 			string member = string.IsNullOrEmpty(this.DisplayMember) ? this.ValueMember : this.DisplayMember;
-			return Convert.ToString(!string.IsNullOrEmpty(member) && row.Band.Columns.Exists(member) ? row.Cells[member].Value : ItemMember(row.ListObject, member));
+			return Convert.ToString(RowMember(row, member));
 		}
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
 		/// <summary>Lists the member of the data source (a data set's table) as the combo's rows.</summary>
@@ -522,7 +559,7 @@ namespace Infragistics.Win.UltraWinGrid
 			this.IsDroppedDown = action == UltraComboAction.Dropdown;
 			if (!this.IsDroppedDown && this.listMenu != null)
 			{
-				System.Windows.Forms.ContextMenuStrip menu = this.listMenu;
+				System.Windows.Forms.ToolStripDropDown menu = this.listMenu;
 				this.listMenu = null;
 				menu.Close();
 			}
@@ -539,14 +576,34 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The combo's edit portion (the stand-in keeps a text box that is not shown).</summary>
 		public System.Windows.Forms.TextBox Textbox { get; } = new System.Windows.Forms.TextBox();
 		public bool LimitToList { get; set; }
+
+		/// <summary>Where the list limits the value, text that no row shows raises ItemNotInList (with the value before it) before the
+		/// Validating event; then, where the handler sets RetainFocus, the validation is cancelled (the focus stays on the combo), else
+		/// the combo goes back to the text of that value.</summary>
+		protected override void OnValidating(CancelEventArgs e)
+		{
+			if (this.LimitToList && !string.IsNullOrEmpty(this.Text) && !this.IsItemInList())
+			{
+				Infragistics.Win.UltraWinEditors.ValidationErrorEventArgs notInList = new Infragistics.Win.UltraWinEditors.ValidationErrorEventArgs { Control = this, InvalidText = this.Text, LastValidValue = this.Value };
+				if (this.ItemNotInList != null)
+					this.ItemNotInList(this, notInList);
+				if (notInList.RetainFocus)
+				{
+					e.Cancel = true;
+					return;
+				}
+				this.Text = this.selectedRow == null ? string.Empty : this.RowText(this.selectedRow);
+			}
+			base.OnValidating(e);
+		}
+
 		public Appearance Appearance { get; set; } = new Appearance();
 		/// <summary>Whether the text is the display text of one of the rows.</summary>
 		public bool IsItemInList()
 		{
 			foreach (UltraGridRow row in this.Rows)
 			{
-				object text = !string.IsNullOrEmpty(this.DisplayMember) && row.Band.Columns.Exists(this.DisplayMember) ? row.Cells[this.DisplayMember].Value : ItemMember(row.ListObject, this.DisplayMember);
-				if (Convert.ToString(text) == this.Text)
+				if (Convert.ToString(RowMember(row, this.DisplayMember)) == this.Text)
 					return true;
 			}
 			return false;

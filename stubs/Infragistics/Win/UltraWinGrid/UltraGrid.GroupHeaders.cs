@@ -15,7 +15,7 @@ namespace Infragistics.Win.UltraWinGrid
 	{
 		private readonly HashSet<UltraGridGroup> collapsedGroups = new HashSet<UltraGridGroup>();
 
-		private static UltraGridGroup GroupOf(UltraGridColumn column)
+		internal static UltraGridGroup GroupOf(UltraGridColumn column)
 		{
 			UltraGridBand band = column.Band;
 			if (band == null || band.RowLayoutStyle != RowLayoutStyle.GroupLayout)

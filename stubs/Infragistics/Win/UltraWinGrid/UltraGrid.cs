@@ -485,7 +485,7 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
-		/// <summary>A reset of the bound list rebuilds the rows (the selection is dropped) and raises InitializeRow for them.</summary>
+		/// <summary>A reset of the bound list rebuilds the rows (the selection is dropped) and raises InitializeRow for them; any other change is drawn.</summary>
 		private void OnListChanged(object sender, ListChangedEventArgs e)
 		{
 			// The calc manager's formulas follow the list's changes.
@@ -495,7 +495,10 @@ namespace Infragistics.Win.UltraWinGrid
 			if (e.ListChangedType != ListChangedType.ItemChanged)
 				this.ListVersion++;
 			if (e.ListChangedType != ListChangedType.Reset)
+			{
+				this.Invalidate();
 				return;
+			}
 			this.rows.Reset();
 			this.selected.Cells.Reset();
 			this.activeRow = null;
@@ -1766,6 +1769,8 @@ namespace Infragistics.Win.UltraWinGrid
 		// cell toggles on a click.
 		private Control editControl;
 		private UltraGridCell editCell;
+		/// <summary>The text the edit control showed when the edit began (null when it began with a typed key).</summary>
+		private string editStartText;
 		private bool endingEdit;
 		private bool mouseActivating;
 
@@ -2024,6 +2029,7 @@ namespace Infragistics.Win.UltraWinGrid
 			this.Controls.Add(control);
 			control.Focus();
 			this.TypeIntoAutoComplete(typed);
+			this.editStartText = typed == null ? control.Text : null;
 			TextBox textBox = control as TextBox;
 			if (textBox != null)
 			{
@@ -2251,8 +2257,9 @@ namespace Infragistics.Win.UltraWinGrid
 					this.editAutoSuggest.Remove();
 				this.editAutoSuggest = null;
 				cell.ExitEditMode();
-				// A list cell left showing the text it had is unchanged (its value need not be an item's data value).
-				if (combo != null && !hosted && text == cell.Text)
+				// A list cell left showing the text it had is unchanged (its value need not be an item's data value); so is a cell
+				// left with the text its edit began with (that text need not convert back to its value, e.g. a byte[] field's).
+				if (!hosted && ((combo != null && text == cell.Text) || (text == this.editStartText && !IsFilterRow(cell.Row))))
 					commit = false;
 				if (!hosted)
 				{

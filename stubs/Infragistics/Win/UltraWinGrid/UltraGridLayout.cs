@@ -300,7 +300,7 @@ namespace Infragistics.Win.UltraWinGrid
 							{
 								column.Width = (int)columnElement.Attribute("Width");
 								column.Hidden = (bool)columnElement.Attribute("Hidden");
-								column.Header.VisiblePosition = (int)columnElement.Attribute("VisiblePosition");
+								column.Header.SetVisiblePosition((int)columnElement.Attribute("VisiblePosition"));
 							}
 				}
 			if (this.Grid != null)

@@ -76,11 +76,17 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 			return d;
 		}
 
-		/// <summary>On leaving, a typed date outside MinValue..MaxValue is held at the nearest limit (shown as the value).</summary>
+		/// <summary>
+		/// On leaving, a typed date outside MinValue..MaxValue is held at the nearest limit (shown as the value), and text that doesn't read
+		/// as the value (a date part left unfilled) shows the value again.
+		/// </summary>
 		protected override void OnValidating(CancelEventArgs e)
 		{
 			if (this.value is DateTime)
 				this.Value = this.Held((DateTime)this.value, false);
+			object parsed;
+			if (!this.ParseText(this.Text.Trim(), out parsed) || !object.Equals(this.value, parsed))
+				this.ShowValue();
 			base.OnValidating(e);
 		}
 
@@ -105,26 +111,46 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 		public System.Drawing.Color SelectedTextForeColor { get; set; }
 		public object MaxValue { get; set; }
 
+		/// <summary>The value; a date is held within MinValue..MaxValue (see Held).</summary>
 		public object Value
 		{
 			get { return this.value; }
 			set
 			{
+				if (value is DateTime)
+					value = this.Held((DateTime)value, false);
 				if (object.Equals(this.value, value))
 					return;
 				this.value = value;
-				this.settingText = true;
-				try
-				{
-					string dateFormat = value is DateTime ? DateMask.ToFormat(this.InputMask) : null;
-					this.Text = dateFormat != null ? ((DateTime)value).ToString(dateFormat) : value is DateTime && this.EditAs == EditAsType.Time ? ((DateTime)value).ToLongTimeString() : Masked(MaskPlaces(this.InputMask), this.Prompt, value);
-				}
-				finally
-				{
-					this.settingText = false;
-				}
+				this.ShowValue();
 				if (this.ValueChanged != null)
 					this.ValueChanged(this, EventArgs.Empty);
+			}
+		}
+
+		/// <summary>Puts the value in the box as its text: a date in the mask's date format, anything else put into the mask.</summary>
+		private void ShowValue()
+		{
+			this.settingText = true;
+			try
+			{
+				string dateFormat = this.value is DateTime ? DateMask.ToFormat(this.Mask) : null;
+				this.Text = dateFormat != null ? ((DateTime)this.value).ToString(dateFormat) : Masked(MaskPlaces(this.Mask), this.Prompt, this.value);
+			}
+			finally
+			{
+				this.settingText = false;
+			}
+		}
+
+		/// <summary>The InputMask; for EditAs Time without one, hours, minutes and seconds (and AM/PM where the culture's long time has it).</summary>
+		private string Mask
+		{
+			get
+			{
+				if (!string.IsNullOrEmpty(this.InputMask) || this.EditAs != EditAsType.Time)
+					return this.InputMask;
+				return "hh:mm:ss" + (System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.LongTimePattern.Contains("t") ? " tt" : string.Empty);
 			}
 		}
 
@@ -146,7 +172,8 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 		/// <summary>
 		/// The value the text gives: none for an empty box; for EditAs Time a time of day ("14:30:00", or the digits "1430" or "143000") on the
 		/// value's day (today while there is none); for DateTime, or a date value, a date; for Double, UInteger and Numeric, or a number
-		/// value, a number of the value's type (else double, uint, decimal); otherwise the text. False while the text reads as none of these.
+		/// value, a number of the value's type (else double, uint, decimal) from the text less the prompts; otherwise the text (less the
+		/// prompts of a mask). False while the text reads as none of these.
 		/// </summary>
 		private bool ParseText(string text, out object parsed)
 		{
@@ -178,11 +205,11 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 				: this.EditAs == EditAsType.Double ? typeof(double) : this.EditAs == EditAsType.UInteger ? typeof(uint) : this.EditAs == EditAsType.Numeric ? typeof(decimal) : null;
 			if (numberType == null)
 			{
-				parsed = this.Text;
+				parsed = MaskPlaces(this.Mask).Count > 0 ? this.Text.Replace(this.Prompt.ToString(), string.Empty) : this.Text;
 				return true;
 			}
 			decimal number;
-			if (!decimal.TryParse(text, System.Globalization.NumberStyles.Number, culture, out number))
+			if (!decimal.TryParse(text.Replace(this.Prompt.ToString(), string.Empty), System.Globalization.NumberStyles.Number, culture, out number))
 				return false;
 			try
 			{
@@ -198,11 +225,13 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 		/// <summary>
 		/// The places of the InputMask, one a character of the text: a literal as a backslash and the character; an input place as its mask
 		/// character: # 9 n (a digit), A a (a letter or digit), ? (a letter), &amp; C (any character), or for a date mask the date format's
-		/// M d y h H m s t. A date mask's / and : are the culture's separators; {LOC} and the like take no place.
+		/// M d y h H m s t. A date mask's / and : are the culture's separators; {LOC} and the like take no place. A number mask
+		/// "{double:-i.f}" is read as its places (see NumberMask).
 		/// </summary>
 		internal static System.Collections.Generic.List<string> MaskPlaces(string inputMask)
 		{
 			System.Collections.Generic.List<string> places = new System.Collections.Generic.List<string>();
+			inputMask = NumberMask(inputMask);
 			string format = DateMask.ToFormat(inputMask);
 			string mask = format ?? inputMask ?? string.Empty;
 			System.Globalization.DateTimeFormatInfo culture = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat;
@@ -223,6 +252,20 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 					places.Add("\\" + c);
 			}
 			return places;
+		}
+
+		/// <summary>
+		/// The places of a number mask "{double:-i.f}" or "{double:-i.f:c}" as a mask of them: a '-' where it allows a sign, i digits, and
+		/// the decimal point and f digits where f isn't 0 ("{double:-9.4}" is "-nnnnnnnnn.nnnn"); any other mask as it is. A ":c" after the
+		/// digits takes no place.
+		/// </summary>
+		internal static string NumberMask(string inputMask)
+		{
+			System.Text.RegularExpressions.Match number = System.Text.RegularExpressions.Regex.Match(inputMask ?? string.Empty, @"^\{double:(-?)(\d+)\.(\d+)(:c)?\}$");
+			if (!number.Success)
+				return inputMask;
+			int fraction = int.Parse(number.Groups[3].Value);
+			return number.Groups[1].Value + new string('n', int.Parse(number.Groups[2].Value)) + (fraction > 0 ? "." + new string('n', fraction) : string.Empty);
 		}
 
 		/// <summary>
@@ -267,6 +310,11 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 				return false;
 			head += literals + c;
 			tail = tail.Length > literals.Length + 1 ? tail.Substring(literals.Length + 1) : string.Empty;
+			// Where the date part's digits after the place would make it no day, month, hour, minute or second with this one, they give way to the prompt.
+			string after = tail.Substring(0, Math.Min(last - at, tail.Length));
+			if (max >= 0 && c != prompt && after.Length > 0 && after.Trim("0123456789".ToCharArray()).Length == 0
+				&& (!int.TryParse(part + after, out number) || number > max || number < ("Mdh".Contains(places[at]) ? 1 : 0)))
+				tail = new string(prompt, after.Length) + tail.Substring(after.Length);
 			for (at = head.Length; tail.Length == 0 && at < places.Count && places[at][0] == '\\'; at++)
 				head += places[at][1];
 			return true;
@@ -303,12 +351,12 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 
 		/// <summary>
 		/// A typed character goes into the mask (see Fill) in place of the selection; one that the mask doesn't take is refused. With no
-		/// InputMask, EditAs UInteger takes digits only.
+		/// InputMask, EditAs Time takes a time (see Mask) and EditAs UInteger digits only.
 		/// </summary>
 		protected override void OnKeyPress(KeyPressEventArgs e)
 		{
 			base.OnKeyPress(e);
-			System.Collections.Generic.List<string> places = MaskPlaces(this.InputMask);
+			System.Collections.Generic.List<string> places = MaskPlaces(this.Mask);
 			e.Handled |= places.Count == 0 && this.EditAs == EditAsType.UInteger && !char.IsControl(e.KeyChar) && !char.IsDigit(e.KeyChar);
 			if (e.Handled || places.Count == 0 || char.IsControl(e.KeyChar) || this.ReadOnly)
 				return;

@@ -13,17 +13,29 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.EndDateTime = endDateTime;
 		}
 
-		public DateTime StartDateTime { get; set; }
+		private DateTime startDateTime, endDateTime;
+		private string subject, description, ownerKey = string.Empty;
+		private bool allDayEvent;
+
+		// A bound appointment's times, texts and owner go to its row's member fields as they change.
+		public DateTime StartDateTime { get { return this.startDateTime; } set { this.startDateTime = value; this.WriteToRow(b => b.StartDateTimeMember, value); } }
 
 		/// <summary>The day the appointment starts on.</summary>
 		public Day Day
 		{
 			get { return this.CalendarInfo != null ? this.CalendarInfo.GetDay(this.StartDateTime, true) : new Day(this.StartDateTime); }
 		}
-		public DateTime EndDateTime { get; set; }
-		public string Subject { get; set; }
-		public bool AllDayEvent { get; set; }
-		public string Description { get; set; }
+		public DateTime EndDateTime { get { return this.endDateTime; } set { this.endDateTime = value; this.WriteToRow(b => b.EndDateTimeMember, value); } }
+		public string Subject { get { return this.subject; } set { this.subject = value; this.WriteToRow(b => b.SubjectMember, value); } }
+		public bool AllDayEvent { get { return this.allDayEvent; } set { this.allDayEvent = value; this.WriteToRow(b => b.AllDayEventMember, value); } }
+		public string Description { get { return this.description; } set { this.description = value; this.WriteToRow(b => b.DescriptionMember, value); } }
+
+		/// <summary>Writes the value to the member field (of the calendar's appointments binding) of the bound appointment's row.</summary>
+		private void WriteToRow(Func<AppointmentsDataBinding, string> member, object value)
+		{
+			if (this.BindingListObject != null && this.CalendarInfo != null)
+				this.CalendarInfo.DataBindingsForAppointments.WriteValue(this, member(this.CalendarInfo.DataBindingsForAppointments), value);
+		}
 		public bool Locked { get; set; }
 		public string Location { get; set; }
 		public object Tag { get; set; }
@@ -76,8 +88,16 @@ namespace Infragistics.Win.UltraWinSchedule
 			get { return this.reminder != null; }
 		}
 
-		/// <summary>The key of the owner; "" for the unassigned owner.</summary>
-		public string OwnerKey { get; set; } = string.Empty;
+		/// <summary>The key of the owner; "" for the unassigned owner (no value in a bound row).</summary>
+		public string OwnerKey
+		{
+			get { return this.ownerKey; }
+			set
+			{
+				this.ownerKey = value;
+				this.WriteToRow(b => b.OwnerKeyMember, string.IsNullOrEmpty(value) ? null : value);
+			}
+		}
 
 		private UltraCalendarInfo calendarInfo;
 

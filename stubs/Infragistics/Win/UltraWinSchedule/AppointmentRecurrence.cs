@@ -148,7 +148,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		private readonly System.Collections.Generic.Dictionary<System.DateTime, Appointment> occurrences = new System.Collections.Generic.Dictionary<System.DateTime, Appointment>();
 
 		/// <summary>The occurrences of the root appointment from start to end: one appointment a date, kept (so a selected or edited one
-		/// stays itself), at the pattern's time (the root's where none is set) and for its duration, with the root's subject.</summary>
+		/// stays itself), at the pattern's time (the root's where none is set) and for its duration, with the root's subject; an
+		/// occurrence removed from the series is left out.</summary>
 		internal System.Collections.Generic.List<Appointment> GetOccurrences(Appointment root, System.DateTime start, System.DateTime end)
 		{
 			System.Collections.Generic.List<Appointment> list = new System.Collections.Generic.List<Appointment>();
@@ -170,7 +171,7 @@ namespace Infragistics.Win.UltraWinSchedule
 					occurrence.Subject = root.Subject;
 					occurrence.Description = root.Description;
 				}
-				if (occurrence.StartDateTime < end && occurrence.EndDateTime > start)
+				if (occurrence.StartDateTime < end && occurrence.EndDateTime > start && !occurrence.IsRemoved)
 					list.Add(occurrence);
 			}
 			return list;

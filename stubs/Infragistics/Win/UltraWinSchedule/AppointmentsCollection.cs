@@ -21,15 +21,22 @@ namespace Infragistics.Win.UltraWinSchedule
 			{
 				// The calendar checks its appointments' reminders: this one is no longer watched alone.
 				this.calendarInfo.UnwatchReminder(item);
+				// A bound calendar's list gets a row for it.
+				this.calendarInfo.DataBindingsForAppointments.OnAppointmentAdded(item);
 				this.calendarInfo.OnViewChanged();
 			}
 		}
 
 		protected override void RemoveItem(int index)
 		{
+			Appointment item = this[index];
 			base.RemoveItem(index);
 			if (this.calendarInfo != null)
+			{
+				// A bound appointment's row goes with it.
+				this.calendarInfo.DataBindingsForAppointments.OnAppointmentRemoved(item);
 				this.calendarInfo.OnViewChanged();
+			}
 		}
 
 		/// <summary>Walks the appointments in order.</summary>

@@ -10,14 +10,17 @@ namespace Infragistics.Win.UltraWinSchedule
 	/// <summary>
 	/// Each row of the bound list becomes an appointment of the calendar (its member fields giving the subject, times,
 	/// owner ...), raising AppointmentDataInitialized; a row without valid times raises AppointmentDataError. The
-	/// appointments are made again when the binding, a member or the list changes (the stand-in writes back only an appointment's
-	/// recurrence).
+	/// appointments are made again when the binding, a member or the list changes (a series keeps its recurrence). The
+	/// other way round, an appointment added to the calendar adds a row (the list's AddNew), one removed removes its row,
+	/// and a change of a bound appointment's subject, description, times, all-day flag, owner or recurrence goes to its
+	/// row's member field.
 	/// </summary>
 	public class AppointmentsDataBinding
 	{
 		private readonly List<Appointment> bound = new List<Appointment>();
 		private IBindingList listWatched;
-		private bool writingRecurrence;
+		/// <summary>Set while the binding writes to the list (its own changes make no appointments again) or makes the appointments.</summary>
+		private bool writing, binding;
 		private string subjectMember, descriptionMember, startDateTimeMember, endDateTimeMember, allDayEventMember, ownerKeyMember;
 
 		public Control BindingContextControl { get; set; }
@@ -74,18 +77,94 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		private void OnListChanged(object sender, ListChangedEventArgs e)
 		{
-			if (!this.writingRecurrence)
+			if (!this.writing)
 				this.Bind();
+		}
+
+		/// <summary>Writes the value (DBNull for none in a data row) to the member field of the bound appointment's row.</summary>
+		internal void WriteValue(Appointment appointment, string member, object value)
+		{
+			object row = appointment.BindingListObject;
+			PropertyDescriptor property = this.binding || row == null || string.IsNullOrEmpty(member) ? null : TypeDescriptor.GetProperties(row).Find(member, true);
+			if (property == null || property.IsReadOnly)
+				return;
+			if (value == null && row is System.Data.DataRowView)
+				value = DBNull.Value;
+			bool was = this.writing;
+			this.writing = true;
+			try
+			{
+				property.SetValue(row, value);
+			}
+			finally
+			{
+				this.writing = was;
+			}
+		}
+
+		/// <summary>An appointment added to the calendar (not made from a row) gets a new row of the list, holding its fields.</summary>
+		internal void OnAppointmentAdded(Appointment appointment)
+		{
+			IBindingList list = this.listWatched;
+			if (this.binding || list == null || !list.AllowNew || appointment.BindingListObject != null || appointment.RecurringAppointmentRoot != null)
+				return;
+			bool was = this.writing;
+			this.writing = true;
+			try
+			{
+				object row = list.AddNew();
+				appointment.BindingListObject = row;
+				this.WriteValue(appointment, this.subjectMember, appointment.Subject);
+				this.WriteValue(appointment, this.descriptionMember, appointment.Description);
+				this.WriteValue(appointment, this.startDateTimeMember, appointment.StartDateTime);
+				this.WriteValue(appointment, this.endDateTimeMember, appointment.EndDateTime);
+				this.WriteValue(appointment, this.allDayEventMember, appointment.AllDayEvent);
+				this.WriteValue(appointment, this.ownerKeyMember, string.IsNullOrEmpty(appointment.OwnerKey) ? null : appointment.OwnerKey);
+				if (appointment.Recurrence != null)
+					this.WriteRecurrence(appointment);
+				ICancelAddNew adding = list as ICancelAddNew;
+				if (adding != null)
+					adding.EndNew(list.IndexOf(row));
+				else if (row is IEditableObject)
+					((IEditableObject)row).EndEdit();
+				appointment.BindingListIndex = list.IndexOf(row);
+				this.bound.Add(appointment);
+			}
+			finally
+			{
+				this.writing = was;
+			}
+		}
+
+		/// <summary>A bound appointment removed from the calendar removes its row (the rows after it move up).</summary>
+		internal void OnAppointmentRemoved(Appointment appointment)
+		{
+			IBindingList list = this.listWatched;
+			if (this.binding || list == null || !this.bound.Remove(appointment))
+				return;
+			bool was = this.writing;
+			this.writing = true;
+			try
+			{
+				int index = list.IndexOf(appointment.BindingListObject);
+				if (index >= 0)
+					list.RemoveAt(index);
+			}
+			finally
+			{
+				this.writing = was;
+			}
+			appointment.BindingListObject = null;
+			appointment.BindingListIndex = -1;
+			foreach (Appointment other in this.bound)
+				other.BindingListIndex = list.IndexOf(other.BindingListObject);
 		}
 
 		/// <summary>Writes the bound appointment's recurrence (its pattern and range as they are now) to its row's RecurrenceMember
 		/// field, DBNull for none, keeping the appointments.</summary>
 		internal void WriteRecurrence(Appointment appointment)
 		{
-			PropertyDescriptor property = string.IsNullOrEmpty(this.RecurrenceMember) ? null : TypeDescriptor.GetProperties(appointment.BindingListObject).Find(this.RecurrenceMember, true);
-			if (property == null)
-				return;
-			object value = DBNull.Value;
+			object value = null;
 			AppointmentRecurrence recurrence = appointment.Recurrence;
 			if (recurrence != null)
 			{
@@ -105,15 +184,7 @@ namespace Infragistics.Win.UltraWinSchedule
 				writer.Flush();
 				value = stream.ToArray();
 			}
-			this.writingRecurrence = true;
-			try
-			{
-				property.SetValue(appointment.BindingListObject, value);
-			}
-			finally
-			{
-				this.writingRecurrence = false;
-			}
+			this.WriteValue(appointment, this.RecurrenceMember, value);
 		}
 
 		/// <summary>Makes the calendar's bound appointments again from the list's rows.</summary>
@@ -128,30 +199,57 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.listWatched = list as IBindingList;
 			if (this.listWatched != null)
 				this.listWatched.ListChanged += this.OnListChanged;
-			foreach (Appointment appointment in this.bound)
-				calendar.Appointments.Remove(appointment);
-			this.bound.Clear();
-			if (list == null)
-				return;
-			PropertyDescriptorCollection properties = ListBindingHelper.GetListItemProperties(list);
-			for (int i = 0; i < list.Count; i++)
+			this.binding = true;
+			try
 			{
-				object row = list[i];
-				object start = Value(properties, row, this.startDateTimeMember);
-				object end = Value(properties, row, this.endDateTimeMember);
-				Appointment appointment = new Appointment(start is DateTime ? (DateTime)start : DateTime.MinValue, end is DateTime ? (DateTime)end : DateTime.MinValue);
-				appointment.Subject = Value(properties, row, this.subjectMember) as string;
-				appointment.Description = Value(properties, row, this.descriptionMember) as string;
-				appointment.AllDayEvent = Value(properties, row, this.allDayEventMember) as bool? ?? false;
-				appointment.OwnerKey = Value(properties, row, this.ownerKeyMember) as string ?? string.Empty;
-				appointment.BindingListIndex = i;
-				appointment.BindingListObject = row;
-				if (!(start is DateTime) || !(end is DateTime) || (DateTime)end < (DateTime)start)
-					calendar.OnAppointmentDataError(new AppointmentDataErrorEventArgs(appointment, "The row at " + i + " has no valid start and end times."));
-				calendar.OnAppointmentDataInitialized(new AppointmentDataInitializedEventArgs(appointment));
-				calendar.Appointments.Add(appointment);
-				this.bound.Add(appointment);
+				// The recurrence a row's series has (its field holds it) stays the series' when the appointments are made again.
+				Dictionary<object, AppointmentRecurrence> recurrences = new Dictionary<object, AppointmentRecurrence>();
+				foreach (Appointment appointment in this.bound)
+				{
+					if (appointment.Recurrence != null)
+						recurrences[RowOf(appointment.BindingListObject)] = appointment.Recurrence;
+					calendar.Appointments.Remove(appointment);
+				}
+				this.bound.Clear();
+				if (list == null)
+					return;
+				PropertyDescriptorCollection properties = ListBindingHelper.GetListItemProperties(list);
+				for (int i = 0; i < list.Count; i++)
+				{
+					object row = list[i];
+					object start = Value(properties, row, this.startDateTimeMember);
+					object end = Value(properties, row, this.endDateTimeMember);
+					Appointment appointment = new Appointment(start is DateTime ? (DateTime)start : DateTime.MinValue, end is DateTime ? (DateTime)end : DateTime.MinValue);
+					appointment.Subject = Value(properties, row, this.subjectMember) as string;
+					appointment.Description = Value(properties, row, this.descriptionMember) as string;
+					appointment.AllDayEvent = Value(properties, row, this.allDayEventMember) as bool? ?? false;
+					appointment.OwnerKey = Value(properties, row, this.ownerKeyMember) as string ?? string.Empty;
+					AppointmentRecurrence recurrence;
+					if (Value(properties, row, this.RecurrenceMember) != null && recurrences.TryGetValue(RowOf(row), out recurrence))
+					{
+						appointment.Recurrence = new AppointmentRecurrence();
+						appointment.Recurrence.InitializeFrom(recurrence, true);
+					}
+					appointment.BindingListIndex = i;
+					appointment.BindingListObject = row;
+					if (!(start is DateTime) || !(end is DateTime) || (DateTime)end < (DateTime)start)
+						calendar.OnAppointmentDataError(new AppointmentDataErrorEventArgs(appointment, "The row at " + i + " has no valid start and end times."));
+					calendar.OnAppointmentDataInitialized(new AppointmentDataInitializedEventArgs(appointment));
+					calendar.Appointments.Add(appointment);
+					this.bound.Add(appointment);
+				}
 			}
+			finally
+			{
+				this.binding = false;
+			}
+		}
+
+		/// <summary>The row a list object stands for (a data row's view stands for the data row).</summary>
+		private static object RowOf(object listObject)
+		{
+			System.Data.DataRowView view = listObject as System.Data.DataRowView;
+			return view != null ? view.Row : listObject;
 		}
 	}
 }

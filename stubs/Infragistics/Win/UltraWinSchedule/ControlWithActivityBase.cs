@@ -50,7 +50,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		private string gestureOwnerKey;
 		private AppointmentsDraggingEventArgs lastDrag;
 
-		/// <summary>A left press on an appointment selects it (Ctrl adds it) and may begin a drag, or on its end edge a resize.</summary>
+		/// <summary>A left press on an appointment takes the focus, selects it (Ctrl adds it) and may begin a drag, or on its end edge a resize.</summary>
 		protected override void OnMouseDown(System.Windows.Forms.MouseEventArgs e)
 		{
 			base.OnMouseDown(e);
@@ -58,6 +58,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			Appointment appointment = e.Button == System.Windows.Forms.MouseButtons.Left ? this.AppointmentFromPoint(e.Location, out atEndEdge) : null;
 			if (appointment == null)
 				return;
+			this.Focus();
 			SelectedAppointmentsCollection selected = this.CalendarInfo.SelectedAppointments;
 			if ((System.Windows.Forms.Control.ModifierKeys & System.Windows.Forms.Keys.Control) == 0 && !selected.Contains(appointment))
 				selected.Clear();
@@ -150,6 +151,36 @@ namespace Infragistics.Win.UltraWinSchedule
 				if (resized.EnterEditMode)
 					this.EditSubject(appointment);
 			}
+			this.Invalidate();
+		}
+
+		/// <summary>Delete removes the selected appointments from the calendar; for an occurrence the user chooses between the
+		/// series and the occurrence alone (which is then removed from its series).</summary>
+		protected override void OnKeyDown(System.Windows.Forms.KeyEventArgs e)
+		{
+			base.OnKeyDown(e);
+			if (e.Handled || e.KeyCode != System.Windows.Forms.Keys.Delete || this.CalendarInfo == null || this.CalendarInfo.SelectedAppointments.Count == 0)
+				return;
+			foreach (Appointment appointment in new System.Collections.Generic.List<Appointment>(this.CalendarInfo.SelectedAppointments))
+			{
+				if (appointment.RecurringAppointmentRoot == null)
+				{
+					this.CalendarInfo.Appointments.Remove(appointment);
+					continue;
+				}
+				RecurrenceEditTypeDialogResult choice;
+				using (RecurrenceEditTypeDialog ask = new RecurrenceEditTypeDialog(appointment, RecurrenceEditTypeDialogType.Delete))
+				{
+					ask.ShowDialog();
+					choice = ask.Result;
+				}
+				if (choice == RecurrenceEditTypeDialogResult.Series)
+					this.CalendarInfo.Appointments.Remove(appointment.RecurringAppointmentRoot);
+				else if (choice == RecurrenceEditTypeDialogResult.Occurrence)
+					appointment.IsRemoved = true;
+			}
+			this.CalendarInfo.SelectedAppointments.Clear();
+			e.Handled = true;
 			this.Invalidate();
 		}
 

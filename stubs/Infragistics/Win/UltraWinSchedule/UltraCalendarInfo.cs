@@ -34,6 +34,8 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.DataBindingsForNotes.CalendarInfo = this;
 			this.selectedNotes = new SelectedNotesCollection(this);
 			this.visibleOwners = new VisibleOwnersCollection(this);
+			// Today is the active day until another is activated.
+			this.activeDay = this.GetDay(System.DateTime.Today, true);
 			this.holidays.CollectionChanged += delegate { this.OnViewChanged(); };
 			this.notes.CollectionChanged += delegate { this.OnViewChanged(); };
 		}
@@ -257,12 +259,38 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>Raised before the recurrence dialog of an appointment opens; a handler that cancels shows its own dialog.</summary>
 		public event DisplayAppointmentRecurrenceDialogEventHandler BeforeDisplayAppointmentRecurrenceDialog;
 
-		/// <summary>Does what the Recurrence button of the appointment dialog does: raises BeforeDisplayAppointmentRecurrenceDialog
-		/// (the stand-in has no recurrence dialog of its own).</summary>
+		/// <summary>Does what the Recurrence button of the appointment dialog does: raises BeforeDisplayAppointmentRecurrenceDialog;
+		/// unless a handler cancels, shows the recurrence dialog for the series' pattern (a new one from the appointment's times
+		/// when it does not recur): OK gives the appointment the pattern, Remove Recurrence takes it away.</summary>
 		internal void DisplayAppointmentRecurrenceDialog(Appointment appointment)
 		{
+			DisplayAppointmentRecurrenceDialogEventArgs e = new DisplayAppointmentRecurrenceDialogEventArgs(appointment, appointment.Recurrence != null || appointment.RecurringAppointmentRoot != null);
 			if (this.BeforeDisplayAppointmentRecurrenceDialog != null)
-				this.BeforeDisplayAppointmentRecurrenceDialog(this, new DisplayAppointmentRecurrenceDialogEventArgs(appointment, appointment.Recurrence != null || appointment.RecurringAppointmentRoot != null));
+				this.BeforeDisplayAppointmentRecurrenceDialog(this, e);
+			if (!e.Cancel)
+			{
+				Appointment series = appointment.RecurringAppointmentRoot ?? appointment;
+				AppointmentRecurrence recurrence = series.Recurrence;
+				if (recurrence == null)
+				{
+					recurrence = new AppointmentRecurrence();
+					recurrence.InitializeFromAppointment(series);
+				}
+				RecurrenceDialogResult result;
+				using (RecurrenceDialog2007 dialog = new RecurrenceDialog2007(series, recurrence, true, e.IsExistingRecurrence, recurrence.Variances.Count > 0))
+				{
+					dialog.ShowDialog();
+					result = dialog.Result;
+				}
+				if (result == RecurrenceDialogResult.OK)
+				{
+					AppointmentRecurrence pattern = new AppointmentRecurrence();
+					pattern.InitializeFrom(recurrence, false);
+					series.Recurrence = pattern;
+				}
+				else if (result == RecurrenceDialogResult.RemoveRecurrence)
+					series.Recurrence = null;
+			}
 			// The views show the occurrences of the recurrence set (or none for one removed).
 			this.OnViewChanged();
 		}
@@ -523,7 +551,7 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		private Day activeDay;
 
-		/// <summary>The day the calendar's views show as active; a move to another date raises AfterActiveDayChanged.</summary>
+		/// <summary>The day the calendar's views show as active (today's at first); a move to another date raises AfterActiveDayChanged.</summary>
 		public Day ActiveDay
 		{
 			get { return this.activeDay; }

@@ -263,6 +263,7 @@ namespace Infragistics.Win.UltraWinTabControl
 				}
 				UltraTab previous = this.selectedTab;
 				this.selectedTab = value;
+				this.selectedInInit = false;
 				this.EnsureTabVisible(value);
 				this.ShowSelectedPage();
 				this.Invalidate();
@@ -276,12 +277,19 @@ namespace Infragistics.Win.UltraWinTabControl
 		/// <summary>Set between BeginInit and EndInit (the designer's setup).</summary>
 		private bool initializing;
 
+		/// <summary>Whether the selected tab was taken during the designer's setup: EndInit raises SelectedTabChanged for it.</summary>
+		private bool selectedInInit;
+
 		internal void OnTabsChanged()
 		{
 			// During the designer's setup, and before the control is created (tabs added in code while the
-			// form is built), the first tab is taken as the selected one without events.
+			// form is built), the first tab is taken as the selected one without events (the designer's
+			// setup raises SelectedTabChanged for it at its end).
 			if (this.selectedTab == null && this.Tabs.Count > 0 && (this.initializing || !this.IsHandleCreated))
+			{
 				this.selectedTab = this.Tabs[0];
+				this.selectedInInit = this.initializing;
+			}
 			if (this.selectedTab == null && this.Tabs.Count > 0)
 				this.SelectedTab = this.Tabs[0];
 			else
@@ -292,6 +300,7 @@ namespace Infragistics.Win.UltraWinTabControl
 		internal void OnTabsCleared()
 		{
 			this.selectedTab = null;
+			this.selectedInInit = false;
 			this.Invalidate();
 		}
 
@@ -1171,6 +1180,12 @@ namespace Infragistics.Win.UltraWinTabControl
 		{
 			this.initializing = false;
 			this.ShowSelectedPage();
+			if (this.selectedInInit)
+			{
+				this.selectedInInit = false;
+				if (this.SelectedTabChanged != null)
+					this.SelectedTabChanged(this, new SelectedTabChangedEventArgs { Tab = this.selectedTab });
+			}
 		}
 		/// <summary>Batches changes until EndUpdate (the stand-in lays out at once, so nothing is held).</summary>
 		public void BeginUpdate()

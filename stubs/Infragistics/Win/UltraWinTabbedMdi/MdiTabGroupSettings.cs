@@ -174,7 +174,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 
 		public Appearance TabListButtonAppearance { get; } = new Appearance();
 
-		/// <summary>Sets each setting back to its default (the manager's Reset).</summary>
+		/// <summary>Sets each setting back to its default and clears the appearances (the manager's Reset).</summary>
 		internal void Reset()
 		{
 			this.TabStyle = default(Infragistics.Win.UltraWinTabs.TabStyle);
@@ -199,6 +199,13 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			this.ButtonStyle = default(UIElementButtonStyle);
 			this.TabButtonStyle = default(UIElementButtonStyle);
 			this.ShowTabListButton = default(DefaultableBoolean);
+			this.CloseButtonAppearance.Reset();
+			this.HotTrackCloseButtonAppearance.Reset();
+			this.PressedCloseButtonAppearance.Reset();
+			this.ScrollButtonAppearance.Reset();
+			this.ScrollTrackAppearance.Reset();
+			this.TabAreaAppearance.Reset();
+			this.TabListButtonAppearance.Reset();
 		}
 	}
 }

@@ -70,7 +70,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 
 		public Appearance TabAppearance { get; } = new Appearance();
 
-		/// <summary>Sets each setting back to its default (the manager's Reset).</summary>
+		/// <summary>Sets each setting back to its default and clears the appearances (the manager's Reset).</summary>
 		internal void Reset()
 		{
 			this.AllowDrag = default(MdiTabDragStyle);
@@ -81,6 +81,10 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			this.AllowClose = default(DefaultableBoolean);
 			this.HotTrack = default(DefaultableBoolean);
 			this.TabWidth = default(int);
+			this.ActiveTabAppearance.Reset();
+			this.SelectedTabAppearance.Reset();
+			this.HotTrackTabAppearance.Reset();
+			this.TabAppearance.Reset();
 		}
 	}
 }

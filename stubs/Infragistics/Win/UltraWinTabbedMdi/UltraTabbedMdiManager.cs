@@ -87,7 +87,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		public event MdiTabGroupEventHandler SplitterDragged;
 		public event MdiTabEventHandler TabActivated;
 
-		/// <summary>Saves the settings and, for each MDI child of the MdiParent, whether it is visible and the PersistedInfo its StoreTab handler gives it (as text).</summary>
+		/// <summary>Saves the settings and, for each MDI child of the MdiParent, whether it is visible, the PersistedInfo its StoreTab handler gives it (as text) and the tab group and place its tab shows in; then the groups' orientation and extents.</summary>
 		public void SaveAsBinary(System.IO.Stream stream)
 		{
 			System.IO.BinaryWriter writer = new System.IO.BinaryWriter(stream);
@@ -95,38 +95,118 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			writer.Write((int)this.ViewStyle);
 			Form[] children = this.MdiParent != null ? this.MdiParent.MdiChildren : new Form[0];
 			writer.Write(children.Length);
+			bool grouped = false;
 			for (int i = 0; i < children.Length; i++)
 			{
 				MdiTab tab = new MdiTab { Index = i, Form = children[i], TextResolved = children[i].Text };
 				if (this.StoreTab != null)
 					this.StoreTab(this, new StoreTabEventArgs(tab));
-				// One byte per tab: 1 = PersistedInfo follows, 2 = the form was hidden (earlier layouts wrote a bool here: 0 or 1).
-				writer.Write((byte)((tab.PersistedInfo != null ? 1 : 0) | (children[i].Visible ? 0 : 2)));
+				MdiTab shown = this.TabFromForm(children[i]);
+				MdiTabGroup group = shown != null ? shown.TabGroup : null;
+				// One byte per tab: 1 = PersistedInfo follows, 2 = the form was hidden, 4 = its group's index and its place there follow (earlier layouts wrote a bool here: 0 or 1).
+				writer.Write((byte)((tab.PersistedInfo != null ? 1 : 0) | (children[i].Visible ? 0 : 2) | (group != null ? 4 : 0)));
 				if (tab.PersistedInfo != null)
 					writer.Write(tab.PersistedInfo.ToString());
+				if (group != null)
+				{
+					writer.Write(group.Index);
+					writer.Write(shown.Index);
+					grouped = true;
+				}
+			}
+			if (grouped)
+			{
+				writer.Write((int)this.Orientation);
+				writer.Write(this.TabGroups.Count);
+				foreach (MdiTabGroup group in this.TabGroups)
+					writer.Write(group.Extent);
 			}
 			writer.Flush();
 		}
 
-		/// <summary>Loads what SaveAsBinary saved, raising RestoreTab for each saved tab (WasVisible tells whether its form was visible).</summary>
+		/// <summary>Loads what SaveAsBinary saved, raising RestoreTab for each saved tab (WasVisible tells whether its form was visible); a restored form shown meanwhile gets its tab in its saved group, and the groups get back their order of tabs, orientation and extents.</summary>
 		public void LoadFromBinary(System.IO.Stream stream)
 		{
 			System.IO.BinaryReader reader = new System.IO.BinaryReader(stream);
 			this.Enabled = reader.ReadBoolean();
 			this.ViewStyle = (ViewStyle)reader.ReadInt32();
 			int count = reader.ReadInt32();
-			for (int i = 0; i < count; i++)
+			List<SavedPlace> places = new List<SavedPlace>();
+			this.restoredGroups = new Dictionary<int, MdiTabGroup>();
+			this.BeginUpdate();
+			try
 			{
-				MdiTab tab = new MdiTab { Index = i };
-				byte flags = reader.ReadByte();
-				if ((flags & 1) != 0)
-					tab.PersistedInfo = reader.ReadString();
-				RestoreTabEventArgs args = new RestoreTabEventArgs(tab) { WasVisible = (flags & 2) == 0 };
-				if (this.RestoreTab != null)
-					this.RestoreTab(this, args);
-				tab.Form = args.Form;
+				for (int i = 0; i < count; i++)
+				{
+					MdiTab tab = new MdiTab { Index = i };
+					byte flags = reader.ReadByte();
+					if ((flags & 1) != 0)
+						tab.PersistedInfo = reader.ReadString();
+					SavedPlace place = new SavedPlace { Group = -1 };
+					if ((flags & 4) != 0)
+					{
+						place.Group = reader.ReadInt32();
+						place.Index = reader.ReadInt32();
+					}
+					RestoreTabEventArgs args = new RestoreTabEventArgs(tab) { WasVisible = (flags & 2) == 0 };
+					this.restoringGroup = place.Group;
+					try
+					{
+						if (this.RestoreTab != null)
+							this.RestoreTab(this, args);
+					}
+					finally
+					{
+						this.restoringGroup = -1;
+					}
+					tab.Form = args.Form;
+					place.Form = args.Form;
+					if (place.Group >= 0)
+						places.Add(place);
+				}
+				if (places.Count > 0)
+				{
+					this.Orientation = (Orientation)reader.ReadInt32();
+					int[] extents = new int[reader.ReadInt32()];
+					for (int i = 0; i < extents.Length; i++)
+						extents[i] = reader.ReadInt32();
+					foreach (KeyValuePair<int, MdiTabGroup> pair in this.restoredGroups)
+						pair.Value.Extent = pair.Key < extents.Length ? extents[pair.Key] : 0;
+					// Each group's tabs in their saved order.
+					places.Sort((x, y) => x.Index.CompareTo(y.Index));
+					foreach (SavedPlace place in places)
+					{
+						MdiTab tab = this.TabFromForm(place.Form);
+						MdiTabGroup group;
+						if (tab != null && this.restoredGroups.TryGetValue(place.Group, out group) && tab.TabGroup == group)
+						{
+							group.Tabs.Remove(tab);
+							group.Tabs.Add(tab);
+						}
+					}
+				}
+			}
+			finally
+			{
+				this.restoredGroups = null;
+				this.EndUpdate();
 			}
 		}
+
+		/// <summary>A restored form with the tab group and the place there its tab was saved in.</summary>
+		private struct SavedPlace
+		{
+			public Form Form;
+			public int Group;
+			public int Index;
+		}
+
+		/// <summary>While LoadFromBinary raises RestoreTab: the saved group of the tab restored (-1: none).</summary>
+		private int restoringGroup = -1;
+
+		/// <summary>While LoadFromBinary runs: the groups made for the saved groups (the first one is the first group there is).</summary>
+		private Dictionary<int, MdiTabGroup> restoredGroups;
+
 		private ViewStyle viewStyle;
 
 		/// <summary>The look of the tab strips.</summary>
@@ -543,12 +623,14 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			return this.mdiParent == null || this.mdiParent.IsDisposed || this.mdiParent.Disposing;
 		}
 
-		/// <summary>Puts a shown form's tab into the group of the last active tab (else the first group; a first group is made when there is none).</summary>
+		/// <summary>Puts a shown form's tab into its saved group while it is restored, else into the group of the last active tab (else the first group; a first group is made when there is none).</summary>
 		private void DisplayTab(MdiTab tab)
 		{
 			if (this.TabDisplaying != null)
 				this.TabDisplaying(this, new MdiTabEventArgs(tab));
 			MdiTabGroup group = this.lastActivatedTab != null && this.lastActivatedTab != tab ? this.lastActivatedTab.TabGroup : null;
+			if (this.restoringGroup >= 0 && !this.restoredGroups.TryGetValue(this.restoringGroup, out group))
+				this.restoredGroups[this.restoringGroup] = group = this.restoredGroups.Count == 0 && this.TabGroups.Count > 0 ? this.TabGroups[0] : this.CreateGroup(this.TabGroups.Count);
 			if (group == null)
 				group = this.TabGroups.Count > 0 ? this.TabGroups[0] : this.CreateGroup(0);
 			this.HiddenTabs.Remove(tab);

@@ -78,7 +78,25 @@ namespace Infragistics.Win.UltraWinTree
 				appearance.Changed += (sender, e) => this.OnSettingChanged();
 			return appearance;
 		}
-		public SortType Sort { get; set; }
+		private SortType sort;
+
+		/// <summary>How the nodes are ordered; a change orders the nodes already there (SortChanged).</summary>
+		public SortType Sort
+		{
+			get { return this.sort; }
+			set
+			{
+				if (this.sort == value)
+					return;
+				this.sort = value;
+				EventHandler handler = SortChanged;
+				if (handler != null)
+					handler(this, EventArgs.Empty);
+			}
+		}
+
+		/// <summary>Raised when a Sort changes, so that the trees whose nodes it orders sort them again.</summary>
+		internal static event EventHandler SortChanged;
 		/// <summary>Compares two nodes (UltraTreeNode) when the nodes are sorted (null: by their text).</summary>
 		public System.Collections.IComparer SortComparer { get; set; }
 		public UIElementBorderStyle BorderStyleNode { get; set; }

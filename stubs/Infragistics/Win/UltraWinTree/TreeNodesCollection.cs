@@ -32,6 +32,12 @@ namespace Infragistics.Win.UltraWinTree
 			set { this.nodesOverride = value; }
 		}
 
+		/// <summary>The collection's own override, or null where none was made.</summary>
+		internal Override OwnOverride
+		{
+			get { return this.nodesOverride; }
+		}
+
 		public int Count
 		{
 			get { return this.nodes.Count; }

@@ -58,6 +58,7 @@ namespace Infragistics.Win.UltraWinTree
 		{
 			this.nodes = new TreeNodesCollection(this, null);
 			Override.SettingChanged += this.OnOverrideSettingChanged;
+			Override.SortChanged += this.OnOverrideSortChanged;
 		}
 
 		/// <summary>A node setting of some override changed: the nodes are measured and drawn again.</summary>
@@ -66,9 +67,23 @@ namespace Infragistics.Win.UltraWinTree
 			this.Invalidate();
 		}
 
+		/// <summary>The Sort of some override changed: where it is the tree's, a level's or a nodes collection's of this tree, the nodes are sorted again.</summary>
+		private void OnOverrideSortChanged(object sender, EventArgs e)
+		{
+			bool own = sender == this.treeOverride || sender == this.nodes.OwnOverride;
+			foreach (KeyValuePair<int, Override> level in this.nodeLevelOverrides.Made)
+				own |= sender == level.Value;
+			if (!own)
+				foreach (UltraTreeNode node in this.AllNodes())
+					own |= node.HasNodes && sender == node.Nodes.OwnOverride;
+			if (own)
+				this.RefreshSort();
+		}
+
 		protected override void Dispose(bool disposing)
 		{
 			Override.SettingChanged -= this.OnOverrideSettingChanged;
+			Override.SortChanged -= this.OnOverrideSortChanged;
 			if (disposing && this.cellTip != null)
 				this.cellTip.Dispose();
 			if (this.boundManager != null)
@@ -380,7 +395,7 @@ namespace Infragistics.Win.UltraWinTree
 				this.ColumnSetGenerated(this, new ColumnSetGeneratedEventArgs(columnSet));
 			if (this.BeforeDataNodesCollectionPopulated != null)
 				this.BeforeDataNodesCollectionPopulated(this, new BeforeDataNodesCollectionPopulatedEventArgs(nodes));
-			// The node's text is its item's value of the set's NodeTextColumn, else of its first visible column.
+			// The node's text is its item's value of the set's NodeTextColumn, else of its first visible column, as the cell shows it.
 			UltraTreeNodeColumn textColumn = columnSet.NodeTextColumn;
 			foreach (UltraTreeNodeColumn column in columnSet.Columns)
 				if (textColumn == null && column.Visible && !IsChapteredColumn(column))
@@ -388,8 +403,7 @@ namespace Infragistics.Win.UltraWinTree
 			System.ComponentModel.PropertyDescriptor textField = textColumn != null ? fields.Find(textColumn.Key, true) : null;
 			foreach (object item in list)
 			{
-				object textValue = textField != null ? textField.GetValue(item) : item;
-				UltraTreeNode node = nodes.Add(null, textValue == null ? string.Empty : textValue.ToString());
+				UltraTreeNode node = new UltraTreeNode();
 				node.ListObject = item;
 				node.BandName = bandName;
 				foreach (System.ComponentModel.PropertyDescriptor field in fields)
@@ -398,6 +412,10 @@ namespace Infragistics.Win.UltraWinTree
 					if (column != null && !IsChapteredColumn(column))
 						node.SetCellValue(column, field.GetValue(item));
 				}
+				// The text is the text column's cell as shown (formatted, a value list's text for its value); a sorted level
+				// takes the node at its place by it.
+				node.Text = textField != null ? GetCellText(node, textColumn) : item == null ? string.Empty : item.ToString();
+				nodes.Add(node);
 				if (this.InitializeDataNode != null)
 					this.InitializeDataNode(this, new InitializeDataNodeEventArgs(node, false));
 				// A text column that is no field of the item (added by ColumnSetGenerated) shows the value InitializeDataNode gave its cell.
@@ -1263,7 +1281,7 @@ namespace Infragistics.Win.UltraWinTree
 			}
 		}
 
-		/// <summary>The element of one node's line (the node is its context): the area before the node (expansion indicator, check box), then its selectable area (its text).</summary>
+		/// <summary>The element of one node's line (the node is its context): the area before the node (its level's indents, expansion indicator, check box), then its selectable area (its text).</summary>
 		private sealed class TreeNodeUIElement : UIElement
 		{
 			public TreeNodeUIElement(UIElement parent, UltraTreeNode node) : base(parent)
@@ -1309,7 +1327,7 @@ namespace Infragistics.Win.UltraWinTree
 					this.CreateElements(child);
 		}
 
-		/// <summary>The tree's own children of an element, placed inside its rectangle: the node area and (while the nodes are taller than the tree) a vertical scroll bar; a line element for each node in view; a node's expansion indicator and check box, then its text.</summary>
+		/// <summary>The tree's own children of an element, placed inside its rectangle: the node area and (while the nodes are taller than the tree) a vertical scroll bar; a line element for each node in view (from the row's start); the area before the node (the levels' indents, its expansion indicator and check box), then its text.</summary>
 		private void CreateDefaultChildElements(UIElement element)
 		{
 			Rectangle rect = element.Rect;
@@ -1350,7 +1368,8 @@ namespace Infragistics.Win.UltraWinTree
 					Rectangle line = node.Bounds;
 					if (line.Bottom < rect.Top || line.Top > rect.Bottom)
 						continue;
-					element.ChildElements.Add(new TreeNodeUIElement(element, node) { Rect = new Rectangle(rect.X + line.X, line.Y, Math.Max(0, rect.Width - line.X), line.Height) });
+					int rowStart = line.X - node.Level * this.Indent;
+					element.ChildElements.Add(new TreeNodeUIElement(element, node) { Rect = new Rectangle(rect.X + rowStart, line.Y, Math.Max(0, rect.Width - rowStart), line.Height) });
 				}
 			}
 			else if (element is TreeNodeUIElement)
@@ -1358,17 +1377,19 @@ namespace Infragistics.Win.UltraWinTree
 				UltraTreeNode node = (UltraTreeNode)element.PrimaryContext;
 				Rectangle label = this.GetLabelBounds(node);
 				int imageWidth = this.GetNodeImage(node) != null ? NodeImageWidth : 0;
-				int preWidth = label.X - imageWidth - node.Bounds.X;
+				int preWidth = label.X - imageWidth - (node.Bounds.X - node.Level * this.Indent);
 				element.ChildElements.Add(new PreNodeAreaUIElement(element) { Rect = new Rectangle(rect.X, rect.Y, preWidth, rect.Height) });
 				element.ChildElements.Add(new NodeSelectableAreaUIElement(element, node) { Rect = new Rectangle(rect.X + preWidth, label.Y, imageWidth + label.Width, label.Height) });
 			}
 			else if (element is PreNodeAreaUIElement)
 			{
+				// The node's expansion indicator and check box stand after the indents of its level.
 				UltraTreeNode node = (UltraTreeNode)element.GetContext(typeof(UltraTreeNode), true);
+				int x = rect.X + node.Level * this.Indent;
 				if (!this.GetExpansionBounds(node).IsEmpty)
-					element.ChildElements.Add(new ExpansionIndicatorUIElement(element) { Rect = new Rectangle(rect.X + 3, rect.Y + (rect.Height - this.ExpansionSize) / 2, this.ExpansionSize, this.ExpansionSize) });
+					element.ChildElements.Add(new ExpansionIndicatorUIElement(element) { Rect = new Rectangle(x + 3, rect.Y + (rect.Height - this.ExpansionSize) / 2, this.ExpansionSize, this.ExpansionSize) });
 				if (this.ShowsCheck(node))
-					element.ChildElements.Add(new NodeCheckBoxUIElement(element) { Rect = new Rectangle(rect.X + NodeIndent, rect.Y + (rect.Height - this.CheckSize) / 2, this.CheckSize, this.CheckSize) });
+					element.ChildElements.Add(new NodeCheckBoxUIElement(element) { Rect = new Rectangle(x + NodeIndent, rect.Y + (rect.Height - this.CheckSize) / 2, this.CheckSize, this.CheckSize) });
 			}
 			else if (element is NodeSelectableAreaUIElement)
 			{
