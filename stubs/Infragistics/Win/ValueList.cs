@@ -134,35 +134,19 @@ namespace Infragistics.Win
 		{
 			if (this.dropDown != null)
 				return true;
-			System.Windows.Forms.ListBox list = new System.Windows.Forms.ListBox { IntegralHeight = false };
+			System.Windows.Forms.ListBox list = new System.Windows.Forms.ListBox();
 			foreach (ValueListItem item in this.valueListItems)
 				list.Items.Add(item.TextResolved);
-			int rows = System.Math.Max(1, System.Math.Min(this.valueListItems.Count, this.MaxDropDownItems > 0 ? this.MaxDropDownItems : 8));
-			list.Size = this.PreferredDropDownSize.IsEmpty ? new System.Drawing.Size(rect.Width, list.ItemHeight * rows + 4) : this.PreferredDropDownSize;
 			if (selectedItemIndex >= 0 && selectedItemIndex < list.Items.Count)
 				list.SelectedIndex = selectedItemIndex;
-			System.Windows.Forms.ToolStripDropDown drop = new System.Windows.Forms.ToolStripDropDown { Padding = System.Windows.Forms.Padding.Empty };
-			drop.Items.Add(new System.Windows.Forms.ToolStripControlHost(list) { Margin = System.Windows.Forms.Padding.Empty, Padding = System.Windows.Forms.Padding.Empty, AutoSize = false, Size = list.Size });
-			System.Action pick = () =>
+			System.Windows.Forms.ToolStripDropDown drop = ListDropDown(list, this.MaxDropDownItems, rect.Width, this.PreferredDropDownSize, index =>
 			{
-				if (list.SelectedIndex >= 0)
-				{
-					this.SelectedIndex = list.SelectedIndex;
-					if (this.owner != null)
-						this.owner.OnSelectedItemChanged();
-					if (this.owner != null)
-						this.owner.OnSelectionChangeCommitted();
-				}
-				drop.Close();
-			};
-			list.MouseClick += (s, e) => pick();
-			list.KeyDown += (s, e) =>
-			{
-				if (e.KeyCode == System.Windows.Forms.Keys.Enter)
-					pick();
-				else if (e.KeyCode == System.Windows.Forms.Keys.Escape)
-					drop.Close();
-			};
+				this.SelectedIndex = index;
+				if (this.owner != null)
+					this.owner.OnSelectedItemChanged();
+				if (this.owner != null)
+					this.owner.OnSelectionChangeCommitted();
+			});
 			drop.Closed += (s, e) =>
 			{
 				this.dropDown = null;
@@ -173,6 +157,34 @@ namespace Infragistics.Win
 			drop.Show(new System.Drawing.Point(rect.Left, rect.Bottom));
 			list.Focus();
 			return true;
+		}
+
+		/// <summary>
+		/// A drop-down holding the filled list, maxItems rows high (8 where none is set) and width wide, or of the size given: a click
+		/// on an item, or Enter, calls pick with the item's index and closes the drop-down; Escape closes it.
+		/// </summary>
+		internal static System.Windows.Forms.ToolStripDropDown ListDropDown(System.Windows.Forms.ListBox list, int maxItems, int width, System.Drawing.Size size, System.Action<int> pick)
+		{
+			int rows = System.Math.Max(1, System.Math.Min(list.Items.Count, maxItems > 0 ? maxItems : 8));
+			list.IntegralHeight = false;
+			list.Size = size.IsEmpty ? new System.Drawing.Size(width, list.ItemHeight * rows + 4) : size;
+			System.Windows.Forms.ToolStripDropDown drop = new System.Windows.Forms.ToolStripDropDown { Padding = System.Windows.Forms.Padding.Empty };
+			drop.Items.Add(new System.Windows.Forms.ToolStripControlHost(list) { Margin = System.Windows.Forms.Padding.Empty, Padding = System.Windows.Forms.Padding.Empty, AutoSize = false, Size = list.Size });
+			System.Action<int> picked = index =>
+			{
+				if (index >= 0)
+					pick(index);
+				drop.Close();
+			};
+			list.MouseClick += (s, e) => picked(list.IndexFromPoint(e.Location));
+			list.KeyDown += (s, e) =>
+			{
+				if (e.KeyCode == System.Windows.Forms.Keys.Enter)
+					picked(list.SelectedIndex);
+				else if (e.KeyCode == System.Windows.Forms.Keys.Escape)
+					drop.Close();
+			};
+			return drop;
 		}
 
 		void IValueList.CloseUp()

@@ -476,34 +476,21 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 			else
 			{
-				System.Windows.Forms.ListBox list = new System.Windows.Forms.ListBox { IntegralHeight = false, Font = this.Font, BackColor = System.Drawing.SystemColors.Window };
+				System.Windows.Forms.ListBox list = new System.Windows.Forms.ListBox { Font = this.Font, BackColor = System.Drawing.SystemColors.Window };
 				foreach (UltraGridRow row in this.Rows)
 				{
 					list.Items.Add(this.RowText(row));
 					if (row == this.selectedRow)
 						list.SelectedIndex = list.Items.Count - 1;
 				}
-				int rows = Math.Max(1, Math.Min(this.Rows.Count, this.MaxDropDownItems > 0 ? this.MaxDropDownItems : 8));
-				list.Size = new System.Drawing.Size(Math.Max(this.Width, this.DropDownWidth), rows * list.ItemHeight + 4);
-				menu = new System.Windows.Forms.ToolStripDropDown { Padding = System.Windows.Forms.Padding.Empty };
-				menu.Items.Add(new System.Windows.Forms.ToolStripControlHost(list) { Margin = System.Windows.Forms.Padding.Empty, Padding = System.Windows.Forms.Padding.Empty, AutoSize = false, Size = list.Size });
-				Action<int> pick = index =>
+				menu = ValueList.ListDropDown(list, this.MaxDropDownItems, Math.Max(this.Width, this.DropDownWidth), System.Drawing.Size.Empty, index =>
 				{
-					if (index >= 0 && index < this.Rows.Count)
+					if (index < this.Rows.Count)
 					{
 						this.SelectedRow = this.Rows[index];
 						this.Invalidate();
 					}
-					this.PerformAction(UltraComboAction.CloseDropdown);
-				};
-				list.MouseClick += (sender, args) => pick(list.IndexFromPoint(args.Location));
-				list.KeyDown += (sender, args) =>
-				{
-					if (args.KeyCode == System.Windows.Forms.Keys.Enter)
-						pick(list.SelectedIndex);
-					else if (args.KeyCode == System.Windows.Forms.Keys.Escape)
-						this.PerformAction(UltraComboAction.CloseDropdown);
-				};
+				});
 			}
 			// The list is dropped down while the menu shows; its closing (after a pick, or dismissed) raises AfterCloseUp.
 			menu.Closed += (sender, args) =>

@@ -90,11 +90,17 @@ namespace Infragistics.Win.UltraWinSchedule
 				return;
 			if (value == null && row is System.Data.DataRowView)
 				value = DBNull.Value;
+			this.Write(() => property.SetValue(row, value));
+		}
+
+		/// <summary>Does the write to the list with the list's changes ignored (they make no appointments again).</summary>
+		private void Write(Action write)
+		{
 			bool was = this.writing;
 			this.writing = true;
 			try
 			{
-				property.SetValue(row, value);
+				write();
 			}
 			finally
 			{
@@ -108,9 +114,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			IBindingList list = this.listWatched;
 			if (this.binding || list == null || !list.AllowNew || appointment.BindingListObject != null || appointment.RecurringAppointmentRoot != null)
 				return;
-			bool was = this.writing;
-			this.writing = true;
-			try
+			this.Write(() =>
 			{
 				object row = list.AddNew();
 				appointment.BindingListObject = row;
@@ -129,11 +133,7 @@ namespace Infragistics.Win.UltraWinSchedule
 					((IEditableObject)row).EndEdit();
 				appointment.BindingListIndex = list.IndexOf(row);
 				this.bound.Add(appointment);
-			}
-			finally
-			{
-				this.writing = was;
-			}
+			});
 		}
 
 		/// <summary>A bound appointment removed from the calendar removes its row (the rows after it move up).</summary>
@@ -142,18 +142,12 @@ namespace Infragistics.Win.UltraWinSchedule
 			IBindingList list = this.listWatched;
 			if (this.binding || list == null || !this.bound.Remove(appointment))
 				return;
-			bool was = this.writing;
-			this.writing = true;
-			try
+			this.Write(() =>
 			{
 				int index = list.IndexOf(appointment.BindingListObject);
 				if (index >= 0)
 					list.RemoveAt(index);
-			}
-			finally
-			{
-				this.writing = was;
-			}
+			});
 			appointment.BindingListObject = null;
 			appointment.BindingListIndex = -1;
 			foreach (Appointment other in this.bound)
