@@ -90,6 +90,9 @@ namespace DataBindingCS.Tests
             Func<UltraGridRow, TimeSpan> time = r => ((DateTime)r.Cells["StartDateTime"].Value).TimeOfDay;
             // The data's times follow the clock: take the appointment farthest in the day from the view's first slot.
             UltraGridRow row = this.Appointments.Rows.Cast<UltraGridRow>().Where(r => r.Cells["Recurrence"].Value == DBNull.Value).OrderByDescending(r => (time(r) - before).Duration()).First();
+            // Showing the time half a day from the row's puts the row out of view whatever the clock.
+            dayView.EnsureTimeSlotVisible(DateTime.Today.Add(time(row)).AddHours(12), true);
+            before = dayView.FirstVisibleTimeSlot != null ? dayView.FirstVisibleTimeSlot.StartTime.TimeOfDay : TimeSpan.FromHours(7);
             this.Appointments.ActiveRow = row;
 
             TimeSpan top = dayView.FirstVisibleTimeSlot.StartTime.TimeOfDay;
@@ -232,6 +235,61 @@ namespace DataBindingCS.Tests
             typeof(Control).GetMethod("OnKeyDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.Field<UltraDayView>("ultraDayView1"), new object[] { new KeyEventArgs(Keys.Delete) });
             Assert.Equal(200, table.Rows.Count);
             Assert.Equal(200, this.Appointments.Rows.Count);
+        }
+
+        [Fact]
+        public void ChangingASeriesRowsTimes_MovesItsOccurrences()
+        {
+            // The series' recurrence dialog is opened and accepted as it is (the pattern keeps the series' times), then the row is
+            // given 14:00-15:00 in the grid.
+            Appointment series = this.Calendar.Appointments[0];
+            Timer timer = new Timer { Interval = 50 };
+            timer.Tick += (s, e) =>
+            {
+                RecurrenceDialog2007 dialog = Application.OpenForms.OfType<RecurrenceDialog2007>().FirstOrDefault();
+                if (dialog == null)
+                    return;
+                timer.Stop();
+                ((Button)dialog.Controls.Find("OK", true).Single()).PerformClick();
+            };
+            timer.Start();
+            typeof(UltraCalendarInfo).GetMethod("DisplayAppointmentRecurrenceDialog", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.Calendar, new object[] { series });
+            DateTime day = series.StartDateTime.Date;
+            UltraGridRow row = this.Appointments.Rows[0];
+            row.Cells["StartDateTime"].Value = day.AddHours(14);
+            row.Cells["EndDateTime"].Value = day.AddHours(15);
+            row.Update();
+
+            System.Collections.Generic.List<Appointment> shown = (System.Collections.Generic.List<Appointment>)typeof(UltraCalendarInfo).GetMethod("GetShownAppointments", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.Calendar, new object[] { day, day.AddDays(10) });
+            Appointment[] occurrences = shown.Where(a => a.RecurringAppointmentRoot != null && a.RecurringAppointmentRoot.BindingListIndex == 0).ToArray();
+            Assert.Equal(10, occurrences.Length);
+            Assert.All(occurrences, a => Assert.Equal(new[] { 14, 15 }, new[] { a.StartDateTime.Hour, a.EndDateTime.Hour }));
+        }
+
+        [Fact]
+        public void AnAppointmentStartingAboveTheFirstSlot_IsCutOffUnderTheDayHeaders()
+        {
+            // The row is given 08:00-11:00 in the grid and the view scrolled to 09:00: the appointment starts above the first slot.
+            UltraDayView dayView = this.Field<UltraDayView>("ultraDayView1");
+            UltraGridRow row = this.Appointments.Rows[20];
+            this.Appointments.ActiveRow = row;
+            DateTime day = ((DateTime)row.Cells["StartDateTime"].Value).Date;
+            row.Cells["StartDateTime"].Value = day.AddHours(8);
+            row.Cells["EndDateTime"].Value = day.AddHours(11);
+            row.Update();
+            this.Calendar.SelectedAppointments.Clear();
+            dayView.EnsureTimeSlotVisible(day.AddHours(23), true);
+            dayView.EnsureTimeSlotVisible(day.AddHours(9), true);
+            Appointment appointment = this.Calendar.Appointments[20];
+            Rectangle box = (Rectangle)typeof(ControlWithActivityBase).GetMethod("AppointmentBounds", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(dayView, new object[] { appointment });
+            Assert.True(box.Top < 10);
+
+            using (Bitmap picture = new Bitmap(dayView.Width, dayView.Height))
+            {
+                dayView.DrawToBitmap(picture, new Rectangle(Point.Empty, picture.Size));
+                for (int x = box.Left + 1; x < box.Right - 1; x++)
+                    Assert.NotEqual(Color.LightSteelBlue.ToArgb(), picture.GetPixel(x, 10).ToArgb());
+            }
         }
 
         [Fact]

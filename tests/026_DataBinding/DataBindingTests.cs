@@ -116,6 +116,28 @@ namespace DataBinding.Tests
         }
 
         [Fact]
+        public void SelectingAnAppointmentInView_LeavesTheDayViewWhereItIs()
+        {
+            UltraDayView dayView = this.Field<UltraDayView>("ultraDayView1");
+            DataTable table = this.Field<DataSet>("_scheduleData").Tables["Appointments"];
+            DataRow dentist = table.NewRow();
+            dentist["Subject"] = "Dentist";
+            dentist["StartDateTime"] = DateTime.Today.AddHours(9);
+            dentist["EndDateTime"] = DateTime.Today.AddHours(9.5);
+            table.Rows.Add(dentist);
+            // The view is scrolled to 08:00 (from the evening): the dentist's 09:00 shows.
+            dayView.EnsureTimeSlotVisible(DateTime.Today.AddHours(23), true);
+            dayView.EnsureTimeSlotVisible(DateTime.Today.AddHours(8), true);
+            TimeSlot top = dayView.FirstVisibleTimeSlot;
+            // As a click on it does: the appointment is selected and the grid goes to its row.
+            this.Calendar.SelectedAppointments.Clear();
+            this.Calendar.SelectedAppointments.Add(this.Calendar.Appointments[200]);
+
+            Assert.Equal(200, this.Appointments.ActiveRow.ListIndex);
+            Assert.Same(top, dayView.FirstVisibleTimeSlot);
+        }
+
+        [Fact]
         public void SelectingAnAppointment_ActivatesItsRow()
         {
             Appointment appointment = this.Calendar.Appointments[77];
@@ -162,6 +184,9 @@ namespace DataBinding.Tests
             Func<UltraGridRow, TimeSpan> time = r => ((DateTime)r.Cells["StartDateTime"].Value).TimeOfDay;
             // The data's times follow the clock: take the appointment farthest in the day from the view's first slot.
             UltraGridRow row = this.Appointments.Rows.Cast<UltraGridRow>().Where(r => r.Cells["Recurrence"].Value == DBNull.Value).OrderByDescending(r => (time(r) - before).Duration()).First();
+            // Showing the time half a day from the row's puts the row out of view whatever the clock.
+            dayView.EnsureTimeSlotVisible(DateTime.Today.Add(time(row)).AddHours(12), true);
+            before = dayView.FirstVisibleTimeSlot != null ? dayView.FirstVisibleTimeSlot.StartTime.TimeOfDay : TimeSpan.FromHours(7);
             this.Appointments.ActiveRow = row;
 
             TimeSpan top = dayView.FirstVisibleTimeSlot.StartTime.TimeOfDay;

@@ -61,6 +61,22 @@ Public Class FrmMainTests
     End Sub
 
     <Fact>
+    Public Sub Load_SortsTheRowsByTheDesignersAscendingMayColumn()
+        Dim form As New frmMain()
+        Try
+            form.Show()
+            Dim grid = Find(Of UltraGrid)(form, "gridData")
+            Dim may = grid.DisplayLayout.Bands(0).Columns("May")
+            Assert.Equal(SortIndicator.Ascending, may.SortIndicator)
+            Assert.Same(may, grid.DisplayLayout.Bands(0).SortedColumns(0))
+            Dim values = grid.Rows.Cast(Of UltraGridRow)().Select(Function(r) CDbl(r.Cells("May").Value)).ToArray()
+            Assert.Equal(values.OrderBy(Function(v) v).ToArray(), values)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Load_AutoFitsAllColumnsSoTheStatisticsShow()
         Dim form As New frmMain()
         Try

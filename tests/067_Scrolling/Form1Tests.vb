@@ -37,4 +37,20 @@ Public Class Form1Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub RetrieveData_GrowsTheRowsOfLongCompanyNamesToTheirWrappedText()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            form.RetrieveData.PerformClick()
+            Application.DoEvents()
+            Dim oneLine = form.UltraGrid1.Rows(0).GetUIElement().Rect
+            Dim corner = form.UltraGrid1.Rows(2)
+            Assert.Equal("Corner Cheese Shop", corner.Cells("CompanyName").Value)
+            Assert.True(corner.GetUIElement().Rect.Height >= 2 * oneLine.Height, "a long name wraps onto a second line")
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

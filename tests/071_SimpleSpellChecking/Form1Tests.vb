@@ -88,16 +88,18 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ModalCheck_ChangesEachMisspeltWordToTheDictionarysSuggestion_ThenCloses()
-        Assert.Equal(Color.Red, SelectionColorAt(form.rtbSpellChecked, "sentance"))
+        Application.DoEvents()
+        Assert.True(MarkedAt(form.rtbSpellChecked, "sentance"))
         Click(form.btSpellCheckRtbModally, Sub(d) Press(d, "Change"))
         Assert.StartsWith("This sentence has a ", form.rtbSpellChecked.Text)
         Assert.Contains(" misspelled words.", form.rtbSpellChecked.Text)
-        Assert.NotEqual(Color.Red, SelectionColorAt(form.rtbSpellChecked, "sentence"))
+        Assert.False(MarkedAt(form.rtbSpellChecked, "sentence"))
     End Sub
 
-    Private Shared Function SelectionColorAt(box As RichTextBox, word As String) As Color
-        box.Select(box.Text.IndexOf(word), word.Length)
-        Return box.SelectionColor
+    ' Whether a red mark lies under the word (the checker draws it over the box, the text keeps its colour).
+    Private Shared Function MarkedAt(box As RichTextBox, word As String) As Boolean
+        Dim x = box.GetPositionFromCharIndex(box.Text.IndexOf(word)).X
+        Return box.Controls.Cast(Of Control)().Any(Function(c) c.BackColor = Color.Red AndAlso c.Left = x)
     End Function
 
     <Fact>

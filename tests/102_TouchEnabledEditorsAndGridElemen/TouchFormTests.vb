@@ -36,7 +36,7 @@ Public Class TouchFormTests
             Assert.Equal(9, combo.Items.Count)
             Assert.Equal("SONY", combo.Text)
             Assert.Equal(9, Grid(form).Rows.Count)
-            Assert.Equal("Apple", Grid(form).Rows(3).Cells("Computer").Value)
+            Assert.Equal("Apple", Grid(form).Rows(1).Cells("Computer").Value)
             Dim layout = Grid(form).DisplayLayout
             Assert.Equal(CardStyle.MergedLabels, layout.Bands(0).CardSettings.Style)
             Assert.Equal(FixedRowIndicator.None, layout.Override.FixedRowIndicator)

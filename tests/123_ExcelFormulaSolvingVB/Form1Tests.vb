@@ -92,4 +92,14 @@ Public Class Form1Tests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ApplyFormula_ThatCannotBeParsed_InR1C1Mode_ShowsTheError()
+        Run(Sub(form)
+                Find(Of UltraComboEditor)(form, "cmbCellReferenceMode").SelectedIndex = 0
+                Find(Of UltraTextEditor)(form, "txtResult").Text = "before"
+                Assert.Equal("before", Apply(form, "=SUM(("))
+                Assert.Equal("Error: the formula could not be parsed.", Find(Of UltraLabel)(form, "lblResult").Text)
+            End Sub)
+    End Sub
+
 End Class

@@ -213,6 +213,24 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub BindingInvoices_SortsThemByDateNotByTheDatesText()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim invoices = DirectCast(form.ultraTree1.DataSource, DataSet).Tables("Invoices")
+            invoices.Rows.Add(5, 1, New DateTime(2022, 5, 9), 10D)
+            invoices.Rows.Add(6, 2, New DateTime(2023, 12, 31), 20D)
+            form.optBindTo.CheckedIndex = 2
+            Dim dates = form.ultraTree1.Nodes.Select(Function(n) CDate(n.Cells("InvoiceDate").Value)).ToArray()
+            Assert.Equal(6, dates.Length)
+            Assert.Equal(dates.OrderBy(Function(d) d).ToArray(), dates)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CheckBoxes_StandClearOfTheGroupBoxes()
         Using form As New Form1()
             For Each check In {form.chkAutoFitColumns, form.chkAlwaysShowBandNodes}

@@ -216,4 +216,35 @@ Public Class SettingsControlsTests
         End Try
     End Sub
 
+    ''' <summary>Each panel's controls lie apart, and each label's box (cbo/ud/up and the label's name) sits right under it.</summary>
+    Private Shared Sub AssertLaidOut(panel As Control)
+        Dim shown = panel.Controls.Cast(Of Control)().ToList()
+        For Each c In shown
+            Assert.False(shown.Any(Function(o) o IsNot c AndAlso o.Bounds.IntersectsWith(c.Bounds)), c.Name & " lies over another control")
+            If c.Name.StartsWith("lbl") Then
+                Dim box = shown.SingleOrDefault(Function(o) {"cbo", "ud", "up"}.Any(Function(p) o.Name = p & c.Name.Substring(3)))
+                If box IsNot Nothing Then Assert.InRange(box.Top - c.Bottom, 0, 8)
+            End If
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub SettingsPages_PlaceEachControlUnderItsLabel_NoneOverAnother()
+        Dim dialog As New TabbedMdiDialog()
+        Try
+            dialog.Show()
+            Application.DoEvents()
+            Dim tabs = dialog.Controls.OfType(Of TabControl)().Single()
+            Dim tabSettings = tabs.TabPages(2).Controls.OfType(Of TabSettingsControl)().Single()
+            AssertLaidOut(tabSettings)
+            AssertLaidOut(tabSettings.Controls("pnlControls"))
+            Dim groupSettings = tabs.TabPages(1).Controls.OfType(Of TabGroupSettingsControl)().Single()
+            For Each page As Control In groupSettings.tabControl1.Controls.OfType(Of Infragistics.Win.UltraWinTabControl.UltraTabPageControl)()
+                AssertLaidOut(page)
+            Next
+        Finally
+            dialog.Close()
+        End Try
+    End Sub
+
 End Class

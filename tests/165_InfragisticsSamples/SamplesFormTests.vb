@@ -46,4 +46,29 @@ Public Class SamplesFormTests
         End Try
     End Sub
 
+    Private Shared Sub Press(grid As UltraGrid, x As Integer, y As Integer)
+        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+    End Sub
+
+    <Fact>
+    Public Sub ChildBandIndicator_ShowsThatBandsRowsUnderTheExpandedBrand()
+        Dim form As New SamplesForm()
+        Try
+            form.Show()
+            Application.DoEvents()
+            Dim grid = Find(Of UltraGrid)(form, "UltraGrid1")
+            Dim audi = grid.Rows(0)
+            Dim row = audi.GetUIElement().Rect
+            Press(grid, row.X - 8, row.Y + row.Height \ 2)
+            Assert.True(audi.Expanded)
+            Assert.Null(audi.ChildBands("ModelA").Rows(0).GetUIElement())
+            ' The ModelA line comes right under Audi; its indicator is left of the child band's rows.
+            Press(grid, row.X + 8, row.Bottom + row.Height \ 2)
+            Assert.NotNull(audi.ChildBands("ModelA").Rows(0).GetUIElement())
+            Assert.Null(audi.ChildBands("ModelB").Rows(0).GetUIElement())
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -45,6 +45,54 @@ Public Class EditorTests
     End Sub
 
     <Fact>
+    Public Sub Enter_AfterAMisspeltWord_StartsANewLine()
+        Run(Sub(main, doc, board)
+                doc.RichTextBox1.Text = "a tset"
+                doc.RichTextBox1.Select(6, 0)
+                doc.RichTextBox1.SelectedText = vbLf
+                doc.RichTextBox1.SelectedText = "teh"
+                Assert.Equal("a tset" & vbLf & "teh", doc.RichTextBox1.Text)
+                Assert.Equal(10, doc.RichTextBox1.SelectionStart)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ItalicThenBold_AddUpOnTextTypedInAChosenSize()
+        Run(Sub(main, doc, board)
+                doc.RichTextBox1.Text = "alpha "
+                doc.RichTextBox1.Select(6, 0)
+                DirectCast(doc.RTFUltraToolbarsManager.Tools("Font Size"), ComboBoxTool).Text = "14"
+                ' Typed keys take the font chosen at the caret.
+                For Each key In "beta"
+                    GetType(RichTextBox).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(doc.RichTextBox1, New Object() {Message.Create(doc.RichTextBox1.Handle, &H102, New IntPtr(AscW(key)), IntPtr.Zero)})
+                Next
+                doc.RichTextBox1.Select(6, 4)
+                DirectCast(doc.RTFUltraToolbarsManager.Tools("Italic"), StateButtonTool).Checked = True
+                Click(doc, "Italic")
+                DirectCast(doc.RTFUltraToolbarsManager.Tools("Bold"), StateButtonTool).Checked = True
+                Click(doc, "Bold")
+                Assert.Equal(FontStyle.Bold Or FontStyle.Italic, doc.RichTextBox1.SelectionFont.Style)
+                Assert.Equal(14.0F, doc.RichTextBox1.SelectionFont.Size)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SaveRTF_KeepsTheSpellingMarksOutOfTheFile()
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "hd175_marks.rtf")
+        Run(Sub(main, doc, board)
+                doc.RichTextBox1.Text = "hello wrold"
+                doc.HasFileName = True
+                doc.Text = path
+                Click(doc, "SaveRTF")
+                Dim saved = File.ReadAllText(path)
+                Assert.Contains("wrold", saved)
+                Assert.DoesNotContain("\ul", saved)
+                Assert.DoesNotContain("\cf1", saved)
+            End Sub)
+        File.Delete(path)
+    End Sub
+
+    <Fact>
     Public Sub AlignCenter_CentersTheSelection()
         Run(Sub(main, doc, board)
                 doc.RichTextBox1.Text = "line"

@@ -34,8 +34,11 @@ Public Class Form1Tests
             ' The view opens at 07:00 until it is scrolled.
             Dim before = If(form.ultraDayView1.FirstVisibleTimeSlot IsNot Nothing, form.ultraDayView1.FirstVisibleTimeSlot.StartTime.TimeOfDay, TimeSpan.FromHours(7))
             Dim time = Function(r As Infragistics.Win.UltraWinGrid.UltraGridRow) CDate(r.Cells("StartDateTime").Value).TimeOfDay
-            ' The data's times follow the clock: take the appointment farthest in the day from the view's first slot.
-            Dim row = form.AppointmentGrid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Where(Function(r) r.Cells("Recurrence").Value Is DBNull.Value).OrderByDescending(Function(r) (time(r) - before).Duration()).First()
+            ' The data's times follow the clock: take the appointment farthest in the day from midday, and show the other end of
+            ' the day (the view shows over twelve hours), so that the row is out of view.
+            Dim row = form.AppointmentGrid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Where(Function(r) r.Cells("Recurrence").Value Is DBNull.Value).OrderByDescending(Function(r) (time(r) - TimeSpan.FromHours(12)).Duration()).First()
+            form.ultraDayView1.EnsureTimeSlotVisible(Date.Today.AddHours(If(time(row).TotalHours < 12, 23.5, 0)), True)
+            before = If(form.ultraDayView1.FirstVisibleTimeSlot IsNot Nothing, form.ultraDayView1.FirstVisibleTimeSlot.StartTime.TimeOfDay, TimeSpan.FromHours(7))
             form.AppointmentGrid.ActiveRow = row
 
             Dim top = form.ultraDayView1.FirstVisibleTimeSlot.StartTime.TimeOfDay

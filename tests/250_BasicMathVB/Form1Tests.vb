@@ -74,4 +74,21 @@ Public Class Form1Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AnEmptiedBox_CountsAsZeroInItsTotalAndTheGrandTotal()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Type(form, "txtAddition", "10", "20", "30", "40")
+            Type(form, "txtSumFunctionRT", "1", "2", "3", "4")
+            Box(form, "txtAddition4").Text = ""
+            Box(form, "txtSumFunctionRT4").Text = ""
+            Assert.Equal("60", Box(form, "txtAdditionTotal").Text)
+            Assert.Equal("6", Box(form, "txtSumFunctionRTTotal").Text)
+            Assert.Equal("66", Box(form, "txtGrandTotal").Text)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -62,6 +62,24 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub TopRow_AfterLastCell_TakesTheActiveCellOutOfTheOldRow()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            Dim grid = form.UltraGrid1
+            form.LastCell.PerformClick()
+            form.TopRow.PerformClick()
+            Assert.Same(grid.Rows(0), grid.ActiveRow)
+            Assert.Null(grid.ActiveCell)
+            ' Next Cell starts again from the first row.
+            form.NextCell.PerformClick()
+            Assert.Same(grid.Rows(0).Cells(1), grid.ActiveCell)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub NextRow_AsTheFirstClick_GoesFromTheRowTheGridActivatedOnFocus_ToItsFirstOrderShownExpanded()
         Dim form As New Form1()
         Try

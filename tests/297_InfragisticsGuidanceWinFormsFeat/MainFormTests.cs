@@ -154,7 +154,7 @@ namespace FeatureBrowser.Tests
             // The down key picks the first row of the list that dropped down under the box.
             typeof(Control).GetMethod("OnKeyDown", Any).Invoke(combo, new object[] { new KeyEventArgs(Keys.Down) });
             Assert.Same(combo.Rows[0], combo.SelectedRow);
-            Assert.Contains(this.form.Controls.OfType<ListBox>(), l => l.Visible && l.Items.Count == 1);
+            Assert.Contains(this.form.Controls.OfType<UltraGrid>(), l => l.Visible && l.Rows.Count == 1);
             typeof(Control).GetMethod("OnKeyDown", Any).Invoke(combo, new object[] { new KeyEventArgs(Keys.Return) });
             Assert.True(this.Explorer.Groups[1].Selected);
             Assert.True(this.TreeOf(1).Nodes[0].Nodes[0].Selected);
@@ -214,7 +214,7 @@ namespace FeatureBrowser.Tests
             Assert.False(combo.IsDroppedDown);
             combo.Text = "node";
             Assert.True(combo.IsDroppedDown);
-            Assert.Contains(this.form.Controls.OfType<ListBox>(), l => l.Visible && l.Items.Count == 1);
+            Assert.Contains(this.form.Controls.OfType<UltraGrid>(), l => l.Visible && l.Rows.Count == 1);
         }
     }
 

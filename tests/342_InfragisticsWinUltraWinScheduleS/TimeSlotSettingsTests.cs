@@ -317,6 +317,24 @@ namespace InfragisticsWinUltraWinScheduleS342.Tests
         }
 
         [Fact]
+        public void Recurrences_AfterDates_RedrawTheDayHeadersWithTheDayNames()
+        {
+            RunSettings((form, owner, original) =>
+            {
+                TabControl tabs = Field<TabControl>(form, "tabDateMode");
+                UltraDayView dayView = Field<UltraDayView>(form, "dayView");
+                tabs.SelectedIndex = 1;
+                Application.DoEvents();
+                int paints = 0;
+                dayView.Paint += (s, e) => paints++;
+                tabs.SelectedIndex = 2;
+                Application.DoEvents();
+                Assert.Equal("dddd", dayView.DayTextFormat);
+                Assert.True(paints > 0);
+            });
+        }
+
+        [Fact]
         public void Recurrences_TabShowsItsListAndItsButtons()
         {
             RunSettings((form, owner, original) =>

@@ -1444,4 +1444,101 @@ Public Class FormsATests
         End Try
     End Sub
 
+    ''' <summary>The bounds of the row's element (the row as drawn), empty while it isn't shown.</summary>
+    Private Shared Function RowBounds(ByVal grid As UltraGrid, ByVal row As UltraGridRow) As Rectangle
+        grid.Refresh()
+        Dim element As Infragistics.Win.UIElement = grid.DisplayLayout.UIElement.GetDescendant(GetType(RowUIElement), row)
+        Return If(element Is Nothing, Rectangle.Empty, element.Rect)
+    End Function
+
+    Private Shared Function PixelAt(ByVal grid As UltraGrid, ByVal x As Integer, ByVal y As Integer) As Integer
+        Using picture As New Bitmap(grid.Width, grid.Height)
+            grid.DrawToBitmap(picture, New Rectangle(0, 0, grid.Width, grid.Height))
+            Return picture.GetPixel(x, y).ToArgb()
+        End Using
+    End Function
+
+    ' frmFixedRows: the two rows fixed at load stay on top in the fixed row colour above the separator while the others scroll; a row's pin
+    ' button fixes it, and the Bottom style moves the fixed rows under the others.
+    <Fact>
+    Public Sub FixedRows_StayInViewAndThePinButtonFixesARow()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmFixedRows = OpenSample(Of frmFixedRows)(explorer, "FixedRows")
+            Dim grid As UltraGrid = form.UltraGrid1
+            Dim bayview As Rectangle = RowBounds(grid, grid.Rows(1))
+            Assert.True(DrawnIn(grid, 1, "CompanyName", Color.LightYellow))
+            Assert.Equal(bayview.Bottom + 6, RowBounds(grid, grid.Rows(2)).Top)
+            Assert.Equal(Color.FromArgb(218, 217, 241).ToArgb(), PixelAt(grid, bayview.Left + 100, bayview.Bottom + 3))
+            Dim bar As VScrollBar = grid.Controls.OfType(Of VScrollBar)().First()
+            bar.Value = bar.Maximum - bar.LargeChange + 1
+            Assert.Equal(bayview, RowBounds(grid, grid.Rows(1)))
+            Assert.True(RowBounds(grid, grid.Rows(2)).IsEmpty)
+            bar.Value = 0
+            grid.Refresh()
+            Dim selector As Rectangle = grid.DisplayLayout.UIElement.GetDescendant(GetType(RowSelectorUIElement), grid.Rows(2)).Rect
+            GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, selector.Right - 8, selector.Top + selector.Height \ 2, 0)})
+            Assert.True(grid.Rows.FixedRows.Contains(grid.Rows(2)))
+            form.ultraComboEditorOverrideFixedRowStyle.Value = FixedRowStyle.Bottom
+            Assert.True(RowBounds(grid, grid.Rows(1)).Top > RowBounds(grid, grid.Rows(3)).Top)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmAddRow: the add row's spacing and the separator height typed in the editors open gaps before and after the (fixed) add row.
+    <Fact>
+    Public Sub AddRow_SpacingAndSeparatorOpenGapsRoundTheAddRow()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmAddRow = OpenSample(Of frmAddRow)(explorer, "AddRow")
+            Dim grid As UltraGrid = form.UltraGrid1
+            Dim top As Integer = RowBounds(grid, grid.Rows.TemplateAddRow).Top
+            form.ultraNumericEditorAddRowSpacingBefore.Value = 5
+            form.ultraNumericEditorAddRowSpacingAfter.Value = 7
+            form.ultraNumericEditorSeparatorHeight.Value = 4
+            Dim addRow As Rectangle = RowBounds(grid, grid.Rows.TemplateAddRow)
+            Assert.Equal(top + 5, addRow.Top)
+            Assert.Equal(addRow.Bottom + 11, RowBounds(grid, grid.Rows(0)).Top)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmFilterRow: the spacing after the filter row and the separator height open a gap under it, the separator in its colour.
+    <Fact>
+    Public Sub FilterRow_SpacingAndSeparatorAreDrawnUnderTheFilterRow()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmFilterRow = OpenSample(Of frmFilterRow)(explorer, "FilterRow")
+            Dim grid As UltraGrid = form.UltraGrid1
+            form.ultraNumericEditorFilterRowSpacingAfter.Value = 10
+            form.ultraNumericEditorSeparatorHeight.Value = 6
+            Dim filterRow As Rectangle = RowBounds(grid, grid.Rows.FilterRow)
+            Assert.Equal(filterRow.Bottom + 16, RowBounds(grid, grid.Rows(0)).Top)
+            Assert.Equal(Color.FromArgb(233, 242, 199).ToArgb(), PixelAt(grid, filterRow.Left + 100, filterRow.Bottom + 3))
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
+    ' frmSummaries52 (not grouped): the summary footer's spacing moves the rows under the (top) summaries down, the separator under the summaries.
+    <Fact>
+    Public Sub Summaries52_FooterSpacingMovesTheRows()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frmSummaries52 = OpenSample(Of frmSummaries52)(explorer, "Summaries52")
+            Dim grid As UltraGrid = form.UltraGrid1
+            form.ultraCheckEditorOutlookGroupBy.Checked = False
+            Dim first As UltraGridRow = grid.Rows.Cast(Of UltraGridRow)().First(Function(r) Not r.IsGroupByRow)
+            Dim top As Integer = RowBounds(grid, first).Top
+            form.ultraNumericEditorSummaryFooterSpacingBefore.Value = 5
+            form.ultraNumericEditorSummaryFooterSpacingAfter.Value = 7
+            Assert.Equal(top + 12, RowBounds(grid, first).Top)
+            Assert.Equal(Color.FromArgb(218, 217, 241).ToArgb(), PixelAt(grid, 100, top + 12 - 7 - 3))
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
 End Class

@@ -448,7 +448,7 @@ Public Class FormsBTests
             g.ActiveCell = added.Cells("ProductID")
             Assert.True(g.PerformAction(UltraGridAction.EnterEditMode))
             Dim list As ComboBox = g.Controls.OfType(Of ComboBox)().Single()
-            Assert.Equal("Sprocket   SKU-1003   $.95", list.GetItemText(list.Items(2)))
+            Assert.Equal("Sprocket", list.GetItemText(list.Items(2)))
             ' The drop-down tells it is dropped down while the cell's list is.
             Invoke(list, "OnDropDown", EventArgs.Empty)
             Assert.True(dropDown.IsDroppedDown)
@@ -1534,13 +1534,13 @@ Public Class FormsBTests
             Dim combo As UltraCombo = form.ultraComboLimitToList
             ' A click on the arrow drops the states' names down; a click on one picks it.
             Invoke(combo, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, combo.Width - 5, 5, 0))
-            Dim drop As ToolStripDropDown = CType(combo.GetType.GetField("listMenu", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(combo), ToolStripDropDown)
-            Dim list As ListBox = CType(CType(drop.Items(0), ToolStripControlHost).Control, ListBox)
+            Dim list As UltraGrid = form.Controls.OfType(Of UltraGrid)().Single(Function(g) g.Visible)
             Assert.True(combo.IsDroppedDown)
             ' Texas is further down: the list scrolls to it.
-            list.TopIndex = list.Items.IndexOf("Texas")
-            Dim texas As Rectangle = list.GetItemRectangle(list.Items.IndexOf("Texas"))
-            Invoke(list, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, texas.X + 5, texas.Y + 2, 0))
+            Dim row As UltraGridRow = combo.Rows.Cast(Of UltraGridRow)().First(Function(r) r.Cells("State").Text = "Texas")
+            list.ActiveRow = row
+            Dim texas As Rectangle = row.Cells("State").GetUIElement(Nothing, Nothing).Rect
+            Invoke(list, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, texas.X + 5, texas.Y + 2, 0))
             Assert.Equal("Texas", combo.Text)
             Assert.Equal("TX", combo.Value)
             Assert.False(combo.IsDroppedDown)
@@ -1576,7 +1576,30 @@ Public Class FormsBTests
         End Try
     End Sub
 
+    ' frm52MiscFeatures' Auto Fit Extend tab: the last column reaches the grid's edge when another is narrowed; None leaves the gap.
+    <Fact>
+    Public Sub MiscFeatures52AutoFitExtendWidensTheLastColumnToTheGridsEdge()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            explorer.Show()
+            Dim f As Form = OpenFromExplorer(explorer, "MiscFeatures52")
+            Dim tabs = CType(Ctl(f, "tabControl"), Infragistics.Win.UltraWinTabControl.UltraTabControl)
+            tabs.SelectedTab = tabs.Tabs("AutoFit_ExtendLastColumn")
+            Dim g As UltraGrid = Grid(f, "grid")
+            Dim band As UltraGridBand = g.DisplayLayout.Bands(0)
+            Dim lastRight As Func(Of Integer) = Function()
+                                                   g.Refresh()
+                                                   Return band.Columns.Cast(Of UltraGridColumn)().Where(Function(c) Not c.Hidden).Max(Function(c) c.Header.GetUIElement().Rect.Right)
+                                               End Function
+            Assert.Equal(AutoFitStyle.ExtendLastColumn, g.DisplayLayout.AutoFitStyle)
+            Dim edge As Integer = lastRight()
+            band.Columns(0).Width -= 40
+            Assert.Equal(edge, lastRight())
+            CType(Ctl(f, "cmbAutoFitStyle"), UltraCombo).Value = "None"
+            Assert.True(lastRight() <= edge - 40)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
 End Class
-
-
-

@@ -150,4 +150,31 @@ Public Class FormsDTests
         End Try
     End Sub
 
+    ' Misc Features 5.1, Combo Sorting and Filtering: the arrow drops the combo's rows down under it as the grid of their columns
+    ' under headers; a click on the StateCode header sorts the list by code, and Down and Enter pick its first row (Alaska, AK).
+    <Fact>
+    Public Sub MiscFeatures51_ComboList_ShowsTheColumns_AndAHeaderClickSortsIt()
+        Dim explorer As frmMain = NewExplorer()
+        Try
+            Dim form As frm51MiscFeatures = OpenSample(Of frm51MiscFeatures)(explorer, "MiscFeatures51", New List(Of String))
+            form.ultraTabControl_Main.SelectedTab = form.ultraTabControl_Main.Tabs.Cast(Of Infragistics.Win.UltraWinTabControl.UltraTab)().First(Function(t) t.TabPage Is form.ultraTabPage_Main_ComboSorting)
+            Dim combo As UltraCombo = form.ultraComboSortInUC
+            Invoke(combo, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, combo.Width - 5, 5, 0))
+            Dim list As UltraGrid = form.Controls.OfType(Of UltraGrid)().Single(Function(g) g.Visible)
+            Assert.Equal(combo.PointToScreen(New System.Drawing.Point(0, combo.Height)), list.PointToScreen(System.Drawing.Point.Empty))
+            Dim header As System.Drawing.Rectangle = list.DisplayLayout.Bands(0).Columns("StateCode").Header.GetUIElement().Rect
+            Assert.True(list.DisplayLayout.Bands(0).Columns("State").Header.GetUIElement().Rect.Left >= header.Right)
+            Invoke(list, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, header.X + 5, header.Y + 5, 0))
+            Invoke(list, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, header.X + 5, header.Y + 5, 0))
+            Assert.True(combo.IsDroppedDown)
+            Invoke(combo, "OnKeyDown", New KeyEventArgs(Keys.Down))
+            Invoke(combo, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+            Assert.False(list.Visible)
+            Assert.Equal("Alaska", combo.Text)
+            Assert.Equal("AK", combo.Value)
+        Finally
+            explorer.Dispose()
+        End Try
+    End Sub
+
 End Class

@@ -59,6 +59,33 @@ public class SaveLoadLayoutTests : IDisposable
     }
 
     [Fact]
+    public void ExtendLastColumn_WidensThePriceColumnToTheGridsEdge_AlsoAfterLoadLayout()
+    {
+        Func<int> priceRight = () => { Grid.Refresh(); return Band.Columns["Price"].Header.GetUIElement().Rect.Right; };
+        Field<UltraComboEditor>("cmbAutoSizeColumns").Value = AutoFitStyle.ExtendLastColumn;
+        int edge = priceRight();
+        Band.Columns["Computer"].Width -= 50;
+        Assert.Equal(edge, priceRight());
+        Field<UltraButton>("btnSave").PerformClick();
+        Field<UltraComboEditor>("cmbAutoSizeColumns").Value = AutoFitStyle.None;
+        Assert.True(priceRight() <= edge - 50);
+        Field<UltraButton>("btnLoad").PerformClick();
+        Assert.Equal(edge, priceRight());
+    }
+
+    [Fact]
+    public void NoneAfterResizeAllColumns_KeepsTheFittedWidths_WhenTheGridWidens()
+    {
+        Func<int> priceRight = () => { Grid.Refresh(); return Band.Columns["Price"].Header.GetUIElement().Rect.Right; };
+        // The combo opens on None while InitializeLayout fits the columns: the user picks ResizeAllColumns, then None.
+        Field<UltraComboEditor>("cmbAutoSizeColumns").Value = AutoFitStyle.ResizeAllColumns;
+        int right = priceRight();
+        Field<UltraComboEditor>("cmbAutoSizeColumns").Value = AutoFitStyle.None;
+        form.Width += 200;
+        Assert.Equal(right, priceRight());
+    }
+
+    [Fact]
     public void CardViewCheckBox_SwitchesCardView()
     {
         int line = Grid.Rows[0].GetUIElement().Rect.Height;

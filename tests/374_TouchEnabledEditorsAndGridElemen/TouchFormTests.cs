@@ -54,7 +54,7 @@ namespace TouchEnabledEditorsAndGridElements.CS.Tests
             Assert.Equal(9, this.Find<UltraComboEditor>("ultraComboEditor").Items.Count);
             Assert.Equal(1, this.Find<UltraComboEditor>("ultraComboEditor").SelectedIndex);
             Assert.Equal(9, this.Grid.Rows.Count);
-            Assert.Equal("Apple", this.Grid.Rows[3].Cells["Computer"].Value);
+            Assert.Equal("Apple", this.Grid.Rows[1].Cells["Computer"].Value);
             UltraGridLayout layout = this.Grid.DisplayLayout;
             Assert.Equal(CardStyle.MergedLabels, layout.Bands[0].CardSettings.Style);
             Assert.Equal(FixedRowIndicator.None, layout.Override.FixedRowIndicator);

@@ -38,6 +38,12 @@ namespace Infragistics.Documents.Excel
 				exception = new FormulaParseException(e.Message, e);
 				return false;
 			}
+			catch (ClosedXML.Parser.ParsingException e)
+			{
+				// R1C1 text is read by the parser directly, which throws its own exception.
+				exception = new FormulaParseException(e.Message, e);
+				return false;
+			}
 			catch (InvalidOperationException)
 			{
 				// The text parsed; only its trial calculation on the blank scratch sheet failed (e.g. a cycle).

@@ -313,7 +313,7 @@ namespace Infragistics.Win.UltraWinCalcManager
 
 		/// <summary>
 		/// Gives each control with a formula its result. The formula's references [//name] (a control's
-		/// alias or name) take the numbers the controls hold; the formula itself is evaluated by
+		/// alias or name) take the numbers the controls hold (0 for an empty text); the formula itself is evaluated by
 		/// ClosedXML's Excel formula engine. A formula whose references are not all numbers held by
 		/// controls, or that does not evaluate, leaves its control as it is.
 		/// </summary>
@@ -353,7 +353,7 @@ namespace Infragistics.Win.UltraWinCalcManager
 				}
 				else
 				{
-					// A reference to a control holding text that is no number gives #VALUE!; other references (empty, unknown) leave the control as it is.
+					// A reference to a control holding text that is no number gives #VALUE!; other references (unknown) leave the control as it is.
 					if (!ReferencesText(pair.Value.Formula))
 						continue;
 					result = new Infragistics.Win.CalcEngine.UltraCalcErrorValue(Infragistics.Win.CalcEngine.UltraCalcErrorCode.Value, "A value of the formula is not a number.");
@@ -629,8 +629,9 @@ namespace Infragistics.Win.UltraWinCalcManager
 					return true;
 				System.Reflection.PropertyInfo property = pair.Key.GetType().GetProperty(string.IsNullOrEmpty(pair.Value.PropertyName) ? "Text" : pair.Value.PropertyName, System.Type.EmptyTypes);
 				object value = property == null ? null : property.GetValue(pair.Key, null);
+				// An empty text counts as 0, as a blank cell does in a sum or an addition.
 				if (value is string)
-					return double.TryParse((string)value, System.Globalization.NumberStyles.Float | System.Globalization.NumberStyles.AllowThousands, System.Globalization.CultureInfo.CurrentCulture, out number);
+					return string.IsNullOrWhiteSpace((string)value) || double.TryParse((string)value, System.Globalization.NumberStyles.Float | System.Globalization.NumberStyles.AllowThousands, System.Globalization.CultureInfo.CurrentCulture, out number);
 				if (value is IConvertible && !(value is bool))
 				{
 					number = Convert.ToDouble(value, System.Globalization.CultureInfo.CurrentCulture);

@@ -511,7 +511,10 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			for (int i = 0; i < this.groups.Count; i++)
 			{
 				if (this.GetHeaderBounds(i).Contains(e.Location))
+				{
 					this.SelectedGroup = this.groups[i];
+					return;
+				}
 			}
 			UltraExplorerBarGroup selected = this.SelectedGroup;
 			if (selected == null || selected.HasContainer || e.Button != MouseButtons.Left || !this.ContentBounds.Contains(e.Location))

@@ -3,6 +3,8 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public enum BandExpansionIndicators
 	{
-		Default = 0
+		Default = 0,
+		/// <summary>Each child band under an expanded row shows a line with its own expansion indicator, which shows and hides the band's rows.</summary>
+		Show = 1
 	}
 }

@@ -73,6 +73,7 @@ namespace Infragistics.Win.UltraWinGrid
 			{
 				column.Band = this.Band;
 				this.columns.Add(column);
+				this.Band.SortedColumns.Follow(column);
 			}
 		}
 

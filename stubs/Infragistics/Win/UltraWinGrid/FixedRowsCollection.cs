@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): the fixed rows of a rows collection, in the order they were fixed.
+// Stand-in for the vendor control library (not its code): the fixed rows of a rows collection, in the order they were fixed (a change draws the grid again).
 using System.Collections;
 using System.Collections.Generic;
 
@@ -7,9 +7,11 @@ namespace Infragistics.Win.UltraWinGrid
 	public class FixedRowsCollection : IEnumerable<UltraGridRow>
 	{
 		private readonly List<UltraGridRow> rows = new List<UltraGridRow>();
+		private readonly UltraGrid grid;
 
-		internal FixedRowsCollection()
+		internal FixedRowsCollection(UltraGrid grid)
 		{
+			this.grid = grid;
 		}
 
 		/// <summary>Fixes the row (a row already fixed stays where it is).</summary>
@@ -17,16 +19,25 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			if (!this.rows.Contains(row))
 				this.rows.Add(row);
+			this.Repaint();
 		}
 
 		public void Remove(UltraGridRow row)
 		{
 			this.rows.Remove(row);
+			this.Repaint();
 		}
 
 		public void Clear()
 		{
 			this.rows.Clear();
+			this.Repaint();
+		}
+
+		private void Repaint()
+		{
+			if (this.grid != null)
+				this.grid.Invalidate();
 		}
 
 		public bool Contains(UltraGridRow row)

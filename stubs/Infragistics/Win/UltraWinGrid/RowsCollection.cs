@@ -8,7 +8,8 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class RowsCollection : IEnumerable<UltraGridRow>
 	{
-		public FixedRowsCollection FixedRows { get; } = new FixedRowsCollection();
+		public FixedRowsCollection FixedRows { get { return this.fixedRows ?? (this.fixedRows = new FixedRowsCollection(this.grid)); } }
+		private FixedRowsCollection fixedRows;
 		private readonly UltraGrid grid;
 		private readonly Dictionary<object, UltraGridRow> rows = new Dictionary<object, UltraGridRow>();
 

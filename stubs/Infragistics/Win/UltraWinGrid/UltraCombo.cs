@@ -4,7 +4,7 @@ using System.ComponentModel;
 
 namespace Infragistics.Win.UltraWinGrid
 {
-	public class UltraCombo : UltraDropDownBase, ISupportInitialize, Infragistics.Win.ICheckedItemList, Infragistics.Win.UltraWinEditors.IEditorButtonOwner
+	public class UltraCombo : UltraDropDownBase, ISupportInitialize, Infragistics.Win.ICheckedItemList, Infragistics.Win.UltraWinEditors.IEditorButtonOwner, System.Windows.Forms.IMessageFilter
 	{
 		/// <summary>The layout of the combo's list (the grid the rows are bound in).</summary>
 		public UltraGridLayout DisplayLayout
@@ -21,10 +21,10 @@ namespace Infragistics.Win.UltraWinGrid
 				this.typedLength = typed;
 				UltraGridRow match = null;
 				foreach (UltraGridRow row in this.Rows)
-					if (match == null && string.Equals(Convert.ToString(RowMember(row, this.DisplayMember)), text, StringComparison.CurrentCultureIgnoreCase))
+					if (match == null && string.Equals(this.RowText(row), text, StringComparison.CurrentCultureIgnoreCase))
 						match = row;
 				this.Text = text;
-				if (match != null)
+				if (match != null && match != this.selectedRow)
 					this.SelectedRow = match;
 			});
 			// The list's layout is initialized once it is bound; the combo reports it as its own.
@@ -33,6 +33,53 @@ namespace Infragistics.Win.UltraWinGrid
 				if (this.InitializeLayout != null)
 					this.InitializeLayout(this, e);
 			};
+			SetUpList(this.list, row =>
+			{
+				this.SelectRow(row);
+				this.PerformAction(UltraComboAction.CloseDropdown);
+				this.Focus();
+			});
+			this.list.LostFocus += (sender, e) => this.CloseListUnlessFocused();
+		}
+
+		/// <summary>Makes the grid a list that shows dropped down (the combo's, a grid cell's drop-down's): it keeps its own position in the rows and shows no group-by box; a click on a row picks it, and only its filter row is edited.</summary>
+		internal static void SetUpList(UltraGrid list, Action<UltraGridRow> pick)
+		{
+			list.BindingContext = new System.Windows.Forms.BindingContext();
+			list.TabStop = false;
+			list.DisplayLayout.GroupByBox.Hidden = true;
+			list.ClickCell += (sender, e) =>
+			{
+				if (e.Cell.Row.ListObject != null)
+					pick(e.Cell.Row);
+			};
+			list.BeforeEnterEditMode += (sender, e) => e.Cancel = list.ActiveCell == null || list.ActiveCell.Row.ListObject != null;
+		}
+
+		/// <summary>
+		/// Places the list on the form under the control, maxItems rows high (8 where it is not set) with a scroll bar for the others, at least
+		/// as wide as the control, the row active (the list hides while there are no rows).
+		/// </summary>
+		internal static void PlaceList(UltraGrid list, System.Windows.Forms.Control under, int maxItems, int width, UltraGridRow active)
+		{
+			System.Windows.Forms.Form form = under.FindForm();
+			if (list.Parent != form)
+				form.Controls.Add(list);
+			list.Font = under.Font;
+			int more = Math.Max(0, list.Rows.Count - (maxItems > 0 ? maxItems : 8));
+			System.Drawing.Point at = form.PointToClient(under.PointToScreen(new System.Drawing.Point(0, under.Height)));
+			list.Bounds = new System.Drawing.Rectangle(at.X, at.Y, Math.Max(under.Width, width), list.ContentHeight - more * list.LineHeight + 2);
+			list.ActiveRow = active;
+			list.Visible = list.Rows.Count > 0;
+			list.BringToFront();
+		}
+
+		/// <summary>Whether the message is a mouse press on the owner's form elsewhere than on the owner or the list (one that closes the open list).</summary>
+		internal static bool PressedElsewhere(ref System.Windows.Forms.Message m, System.Windows.Forms.Control owner, System.Windows.Forms.Control list)
+		{
+			const int LeftButtonDown = 0x201, RightButtonDown = 0x204;
+			System.Windows.Forms.Control target = m.Msg == LeftButtonDown || m.Msg == RightButtonDown ? System.Windows.Forms.Control.FromHandle(m.HWnd) : null;
+			return target != null && target.FindForm() == owner.FindForm() && target != owner && !owner.Contains(target) && target != list && !list.Contains(target);
 		}
 
 		public event InitializeLayoutEventHandler InitializeLayout;
@@ -113,7 +160,22 @@ namespace Infragistics.Win.UltraWinGrid
 				return values;
 			}
 		}
-		public string SelectedText { get; set; }
+		/// <summary>The selected part of the text (the part a completion appended, or all of it); setting it replaces that part.</summary>
+		public string SelectedText
+		{
+			get { return (this.Text ?? string.Empty).Substring(this.SelectionStart); }
+			set
+			{
+				this.Text = (this.Text ?? string.Empty).Substring(0, this.SelectionStart) + value;
+				this.typedLength = this.Text.Length;
+			}
+		}
+
+		/// <summary>Where the selected part of the text starts.</summary>
+		private int SelectionStart
+		{
+			get { return this.allSelected ? 0 : Math.Min(this.typedLength, (this.Text ?? string.Empty).Length); }
+		}
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		private object value;
@@ -203,15 +265,9 @@ namespace Infragistics.Win.UltraWinGrid
 				this.value = value;
 				// The row of the value (if the list holds it) becomes the selected row and gives the text.
 				// An enum value also finds the item that is its name (a list of the enum's names).
-				this.selectedRow = null;
-				foreach (UltraGridRow row in this.Rows)
-					if (object.Equals(RowMember(row, this.ValueMember), value)
-						|| (value is Enum && RowMember(row, this.ValueMember) is string && (string)RowMember(row, this.ValueMember) == value.ToString()))
-					{
-						this.selectedRow = row;
-						this.Text = Convert.ToString(RowMember(row, this.DisplayMember));
-						break;
-					}
+				this.selectedRow = this.RowOfValue(value);
+				if (this.selectedRow != null)
+					this.Text = this.RowText(this.selectedRow);
 				// No value (DBNull too) empties the text.
 				if (value == null || value is DBNull)
 					this.Text = string.Empty;
@@ -220,9 +276,19 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
+		/// <summary>The row whose ValueMember holds the value (null where none does).</summary>
+		private UltraGridRow RowOfValue(object value)
+		{
+			foreach (UltraGridRow row in this.Rows)
+				if (object.Equals(RowMember(row, this.ValueMember), value)
+					|| (value is Enum && RowMember(row, this.ValueMember) is string && (string)RowMember(row, this.ValueMember) == value.ToString()))
+					return row;
+			return null;
+		}
+
 		private object dataSource;
 		private UltraGridRow selectedRow;
-		/// <summary>The grid of the combo's list (not shown): one row per item of the data source.</summary>
+		/// <summary>The grid of the combo's list (shown while dropped down): one row per item of the data source.</summary>
 		private readonly UltraGrid list = new UltraGrid();
 
 		/// <summary>Setting it lists the source's items as the combo's rows (a source that is no list, such as a dictionary, lists its entries).</summary>
@@ -235,7 +301,7 @@ namespace Infragistics.Win.UltraWinGrid
 				this.selectedRow = null;
 				bool isList = value == null || value is System.Collections.IList || value is IListSource;
 				this.list.DataSource = isList ? value : new System.Collections.ArrayList(new System.Collections.Generic.List<object>(System.Linq.Enumerable.Cast<object>((System.Collections.IEnumerable)value)));
-				if (this.rowList != null && this.rowList.Visible)
+				if (this.RowListShown)
 					this.FillRowList();
 			}
 		}
@@ -297,7 +363,7 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			System.Collections.Generic.List<string> texts = new System.Collections.Generic.List<string>();
 			foreach (UltraGridRow row in this.Rows)
-				texts.Add(Convert.ToString(RowMember(row, this.DisplayMember)));
+				texts.Add(this.RowText(row));
 			return texts;
 		}
 
@@ -318,6 +384,28 @@ namespace Infragistics.Win.UltraWinGrid
 				this.Text = text;
 				e.Handled = true;
 			}
+			else if (!e.Handled && !char.IsControl(e.KeyChar) && string.IsNullOrEmpty(this.CheckedListSettings.CheckStateMember))
+			{
+				// A DropDownList combo (not one of check boxes) selects the first row whose text starts with the characters typed (one that goes on no row's text starts anew).
+				string text = this.Text ?? string.Empty;
+				string typed = text.Substring(0, Math.Min(this.typedLength, text.Length)) + e.KeyChar;
+				UltraGridRow row = this.RowStartingWith(typed) ?? this.RowStartingWith(typed = e.KeyChar.ToString());
+				if (row != null)
+				{
+					this.SelectRow(row);
+					this.typedLength = typed.Length;
+				}
+				e.Handled = true;
+			}
+		}
+
+		/// <summary>The first shown row whose text starts with the text (case aside).</summary>
+		private UltraGridRow RowStartingWith(string text)
+		{
+			foreach (UltraGridRow row in this.Rows)
+				if (!row.HiddenResolved && this.RowText(row).StartsWith(text, StringComparison.CurrentCultureIgnoreCase))
+					return row;
+			return null;
 		}
 
 		/// <summary>Whether typing goes into the text (every style but DropDownList).</summary>
@@ -338,30 +426,73 @@ namespace Infragistics.Win.UltraWinGrid
 				e.Handled = true;
 				return;
 			}
-			// While the row list is down, the up and down keys select the row above or below.
-			if (this.rowList != null && this.rowList.Visible && (e.KeyCode == System.Windows.Forms.Keys.Up || e.KeyCode == System.Windows.Forms.Keys.Down) && this.rowList.Items.Count > 0)
+			if (this.autoSuggest.KeyDown(e.KeyCode))
 			{
-				int index = Math.Max(0, Math.Min(this.rowList.Items.Count - 1, this.rowList.SelectedIndex + (e.KeyCode == System.Windows.Forms.Keys.Down ? 1 : -1)));
-				this.rowList.SelectedIndex = index;
-				this.SelectedRow = this.Rows[index];
 				e.Handled = true;
 				return;
 			}
-			if (this.autoSuggest.KeyDown(e.KeyCode))
+			// F4 and Alt+Down (or Alt+Up) drop the list down or close it.
+			if (e.KeyCode == System.Windows.Forms.Keys.F4 || (e.Alt && (e.KeyCode == System.Windows.Forms.Keys.Up || e.KeyCode == System.Windows.Forms.Keys.Down)))
+			{
+				if (this.IsDroppedDown)
+					this.PerformAction(UltraComboAction.CloseDropdown);
+				else
+					this.ShowList();
 				e.Handled = true;
-			else
-				base.OnKeyDown(e);
+				return;
+			}
+			// Up and Down select the row above or below (in the list's order), the list open or closed (not in a list of check boxes).
+			if ((e.KeyCode == System.Windows.Forms.Keys.Up || e.KeyCode == System.Windows.Forms.Keys.Down) && string.IsNullOrEmpty(this.CheckedListSettings.CheckStateMember))
+			{
+				System.Collections.Generic.List<UltraGridRow> shown = System.Linq.Enumerable.ToList(System.Linq.Enumerable.Where(this.Rows, r => !r.HiddenResolved));
+				int index = shown.IndexOf(this.selectedRow);
+				if (shown.Count > 0)
+					this.SelectRow(shown[index < 0 ? 0 : Math.Max(0, Math.Min(shown.Count - 1, index + (e.KeyCode == System.Windows.Forms.Keys.Down ? 1 : -1)))]);
+				e.Handled = true;
+				return;
+			}
+			base.OnKeyDown(e);
+			// Enter and Escape close the open list (the row the keys selected stays selected).
+			if (!e.Handled && (e.KeyCode == System.Windows.Forms.Keys.Enter || e.KeyCode == System.Windows.Forms.Keys.Escape) && this.IsDroppedDown)
+			{
+				this.PerformAction(UltraComboAction.CloseDropdown);
+				e.Handled = true;
+			}
+		}
+
+		/// <summary>Selects the row (its whole text shows selected), and shows it as the open list's active row.</summary>
+		private void SelectRow(UltraGridRow row)
+		{
+			this.SelectedRow = row;
+			this.typedLength = 0;
+			if (this.RowListShown)
+				this.list.ActiveRow = row;
+			this.Invalidate();
 		}
 
 		protected override void OnLostFocus(EventArgs e)
 		{
 			base.OnLostFocus(e);
 			this.Invalidate();
+			this.CloseListUnlessFocused();
+		}
+
+		/// <summary>Once the focus has gone on, the open list closes where it went neither to the combo nor into the list (its filter row, or the filter list it drops down).</summary>
+		private void CloseListUnlessFocused()
+		{
+			if (this.IsHandleCreated)
+				this.BeginInvoke((Action)(() =>
+				{
+					System.Windows.Forms.Control active = this.list.Parent == null ? null : this.list.FindForm().ActiveControl;
+					if (this.RowListShown && !this.Focused && active != this.list && !this.list.Contains(active))
+						this.PerformAction(UltraComboAction.CloseDropdown);
+				}));
 		}
 
 		protected override bool IsInputKey(System.Windows.Forms.Keys keyData)
 		{
-			return ((this.autoSuggest.IsShown || (this.rowList != null && this.rowList.Visible)) && (keyData == System.Windows.Forms.Keys.Up || keyData == System.Windows.Forms.Keys.Down || keyData == System.Windows.Forms.Keys.Enter)) || base.IsInputKey(keyData);
+			return keyData == System.Windows.Forms.Keys.Up || keyData == System.Windows.Forms.Keys.Down || keyData == (System.Windows.Forms.Keys.Alt | System.Windows.Forms.Keys.Down) || keyData == (System.Windows.Forms.Keys.Alt | System.Windows.Forms.Keys.Up)
+				|| ((this.autoSuggest.IsShown || this.IsDroppedDown) && (keyData == System.Windows.Forms.Keys.Enter || keyData == System.Windows.Forms.Keys.Escape)) || base.IsInputKey(keyData);
 		}
 
 		/// <summary>Until EndInit the list keeps a data source set and binds it then (after the designer's bands are in place).</summary>
@@ -403,95 +534,70 @@ namespace Infragistics.Win.UltraWinGrid
 			System.Windows.Forms.ControlPaint.DrawComboButton(e.Graphics, this.Width - button - 1, 1, button, this.Height - 2, System.Windows.Forms.ButtonState.Flat);
 		}
 
-		/// <summary>A click drops down the rows' display texts; picking one selects its row.</summary>
+		/// <summary>A click drops the list down (or closes it); picking a row selects it.</summary>
 		protected override void OnMouseDown(System.Windows.Forms.MouseEventArgs e)
 		{
 			// Where the text takes typing, a click on it takes the focus (and ends a selection); the arrow drops the list down.
 			this.allSelected = false;
+			this.Focus();
 			if (e.Button != System.Windows.Forms.MouseButtons.Left || ((this.autoSuggest.Active || this.Editable) && e.X < this.Width - 18))
 			{
-				this.Focus();
 				base.OnMouseDown(e);
 				return;
 			}
-			this.ShowList();
+			if (this.RowListShown)
+				this.PerformAction(UltraComboAction.CloseDropdown);
+			else
+				this.ShowList();
 		}
 
-		/// <summary>The list PerformAction drops down: under the combo on its form, leaving the keyboard to the combo (its text takes typing, the arrow keys pick rows).</summary>
-		private System.Windows.Forms.ListBox rowList;
+		/// <summary>Whether the list (the grid of the rows) shows under the combo.</summary>
+		private bool RowListShown
+		{
+			get { return this.list.Parent != null && this.list.Visible; }
+		}
 
+		/// <summary>
+		/// The list drops down under the combo on its form as the grid of the rows (their visible columns under their headers, sorted,
+		/// filtered and sized as the layout allows), leaving the keyboard to the combo (its text takes typing, the arrow keys pick rows).
+		/// </summary>
 		private void ShowRowList()
 		{
-			System.Windows.Forms.Form form = this.FindForm();
-			if (this.rowList == null)
-			{
-				this.rowList = new System.Windows.Forms.ListBox { TabStop = false, IntegralHeight = false };
-				this.rowList.MouseDown += (sender, e) =>
-				{
-					int index = this.rowList.IndexFromPoint(e.Location);
-					if (index >= 0 && index < this.Rows.Count)
-						this.SelectedRow = this.Rows[index];
-					this.PerformAction(UltraComboAction.CloseDropdown);
-					this.Focus();
-				};
-			}
-			if (this.rowList.Parent != form)
-				form.Controls.Add(this.rowList);
 			this.IsDroppedDown = true;
 			this.FillRowList();
+			System.Windows.Forms.Application.AddMessageFilter(this);
 		}
 
-		/// <summary>Lists the rows' display texts under the combo (the list hides while there are none).</summary>
+		/// <summary>While the list is open, a mouse press elsewhere on the combo's form (not on the combo or the list) closes it.</summary>
+		bool System.Windows.Forms.IMessageFilter.PreFilterMessage(ref System.Windows.Forms.Message m)
+		{
+			if (this.RowListShown && PressedElsewhere(ref m, this, this.list))
+				this.PerformAction(UltraComboAction.CloseDropdown);
+			return false;
+		}
+
+		/// <summary>Places the list under the combo, MaxDropDownItems rows high, the selected row active (the list hides while there are no rows).</summary>
 		private void FillRowList()
 		{
-			System.Windows.Forms.Form form = this.rowList.FindForm();
-			this.rowList.Items.Clear();
-			foreach (UltraGridRow row in this.Rows)
-				this.rowList.Items.Add(this.RowText(row));
-			this.rowList.Font = this.Font;
-			System.Drawing.Point at = form.PointToClient(this.PointToScreen(new System.Drawing.Point(0, this.Height)));
-			this.rowList.Bounds = new System.Drawing.Rectangle(at.X, at.Y, Math.Max(this.Width, this.DropDownWidth), Math.Min(8, Math.Max(1, this.Rows.Count)) * this.rowList.ItemHeight + 4);
-			this.rowList.Visible = this.Rows.Count > 0;
+			PlaceList(this.list, this, this.MaxDropDownItems, this.DropDownWidth, this.selectedRow);
 			// An emptied list is hidden and no longer dropped down (rows drop it down again).
 			if (this.Rows.Count == 0)
 				this.IsDroppedDown = false;
-			this.rowList.BringToFront();
 		}
 
 		/// <summary>The list shown dropped down (null while it is closed).</summary>
 		private System.Windows.Forms.ToolStripDropDown listMenu;
 
-		/// <summary>
-		/// Drops the list of the rows' display texts down under the combo, MaxDropDownItems rows high (8 where it is not set) with a
-		/// scroll bar for the others; picking one (a click, or Enter) selects its row.
-		/// </summary>
+		/// <summary>Drops the list down under the combo (with a CheckStateMember, the rows' check boxes).</summary>
 		private void ShowList()
 		{
-			System.Windows.Forms.ToolStripDropDown menu;
-			if (!string.IsNullOrEmpty(this.CheckedListSettings.CheckStateMember))
+			if (string.IsNullOrEmpty(this.CheckedListSettings.CheckStateMember))
 			{
-				System.Windows.Forms.ContextMenuStrip checks = new System.Windows.Forms.ContextMenuStrip();
-				this.AddCheckItems(checks);
-				menu = checks;
+				this.PerformAction(UltraComboAction.Dropdown);
+				return;
 			}
-			else
-			{
-				System.Windows.Forms.ListBox list = new System.Windows.Forms.ListBox { Font = this.Font, BackColor = System.Drawing.SystemColors.Window };
-				foreach (UltraGridRow row in this.Rows)
-				{
-					list.Items.Add(this.RowText(row));
-					if (row == this.selectedRow)
-						list.SelectedIndex = list.Items.Count - 1;
-				}
-				menu = ValueList.ListDropDown(list, this.MaxDropDownItems, Math.Max(this.Width, this.DropDownWidth), System.Drawing.Size.Empty, index =>
-				{
-					if (index < this.Rows.Count)
-					{
-						this.SelectedRow = this.Rows[index];
-						this.Invalidate();
-					}
-				});
-			}
+			System.Windows.Forms.ContextMenuStrip menu = new System.Windows.Forms.ContextMenuStrip();
+			this.AddCheckItems(menu);
 			// The list is dropped down while the menu shows; its closing (after a pick, or dismissed) raises AfterCloseUp.
 			menu.Closed += (sender, args) =>
 			{
@@ -503,8 +609,15 @@ namespace Infragistics.Win.UltraWinGrid
 			menu.Show(this, new System.Drawing.Point(0, this.Height));
 		}
 
+		/// <summary>Text that isn't the selected row's (none, or typed) clears the selection; typed text that names a row selects it.</summary>
 		protected override void OnTextChanged(EventArgs e)
 		{
+			if (this.selectedRow != null && this.Text != this.RowText(this.selectedRow))
+				this.selectedRow = null;
+			if (this.selectedRow == null && !string.IsNullOrEmpty(this.Text) && !this.ChecksMakeValue)
+				foreach (UltraGridRow row in this.Rows)
+					if (this.selectedRow == null && this.RowText(row) == this.Text)
+						this.SelectedRow = row;
 			base.OnTextChanged(e);
 			this.allSelected = false;
 			this.Invalidate();
@@ -520,10 +633,11 @@ namespace Infragistics.Win.UltraWinGrid
 				i => this.SetCheckState(i, this.GetCheckState(i) == System.Windows.Forms.CheckState.Checked ? System.Windows.Forms.CheckState.Unchecked : System.Windows.Forms.CheckState.Checked));
 		}
 
-		/// <summary>The row's display text: its DisplayMember (the ValueMember when none is set) cell.</summary>
+		/// <summary>The row's display text: its DisplayMember (the ValueMember when none is set, else the first visible column) cell.</summary>
 		private string RowText(UltraGridRow row)
 		{
-			string member = string.IsNullOrEmpty(this.DisplayMember) ? this.ValueMember : this.DisplayMember;
+			string member = !string.IsNullOrEmpty(this.DisplayMember) ? this.DisplayMember : !string.IsNullOrEmpty(this.ValueMember) ? this.ValueMember
+				: System.Linq.Enumerable.FirstOrDefault(System.Linq.Enumerable.Select(System.Linq.Enumerable.OrderBy(System.Linq.Enumerable.Where(row.Band.Columns, c => !c.Hidden), c => c.Header.VisiblePosition), c => c.Key));
 			return Convert.ToString(RowMember(row, member));
 		}
 		public EmbeddableElementDisplayStyle DisplayStyle { get; set; }
@@ -550,8 +664,11 @@ namespace Infragistics.Win.UltraWinGrid
 				this.listMenu = null;
 				menu.Close();
 			}
-			if (!this.IsDroppedDown && this.rowList != null)
-				this.rowList.Visible = false;
+			if (!this.IsDroppedDown && this.list.Parent != null)
+			{
+				this.list.Visible = false;
+				System.Windows.Forms.Application.RemoveMessageFilter(this);
+			}
 			if (wasDroppedDown && !this.IsDroppedDown && this.AfterCloseUp != null)
 				this.AfterCloseUp(this, EventArgs.Empty);
 			return true;
@@ -579,6 +696,7 @@ namespace Infragistics.Win.UltraWinGrid
 					e.Cancel = true;
 					return;
 				}
+				this.selectedRow = this.RowOfValue(this.value);
 				this.Text = this.selectedRow == null ? string.Empty : this.RowText(this.selectedRow);
 			}
 			base.OnValidating(e);
@@ -590,7 +708,7 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			foreach (UltraGridRow row in this.Rows)
 			{
-				if (Convert.ToString(RowMember(row, this.DisplayMember)) == this.Text)
+				if (this.RowText(row) == this.Text)
 					return true;
 			}
 			return false;

@@ -1,6 +1,8 @@
 // Stand-in for the vendor control library (not its code): band headers (the rest of the grid is in UltraGrid.cs). A band whose
 // HeaderVisible is set shows a line above its column (and group) headers or its card area, across its columns, with its header's caption (the
-// band's key until a caption is set). EditHeader finds a band or group header's place here to put its edit box over it.
+// band's key until a caption is set). EditHeader finds a band or group header's place here to put its edit box over it. Where the layout's
+// BandExpansionIndicators shows them, each child band under an expanded row has a line of its own with its caption and an expansion
+// indicator that shows and hides the band's rows there (hidden at first).
 using System.Collections.Generic;
 using System.Drawing;
 using System.Linq;
@@ -63,6 +65,52 @@ namespace Infragistics.Win.UltraWinGrid
 							return span.Value;
 			}
 			return null;
+		}
+
+		/// <summary>The child bands whose rows show under their parent rows (where the child bands have lines of their own).</summary>
+		private readonly HashSet<RowsCollection> expandedChildBands = new HashSet<RowsCollection>();
+
+		/// <summary>Adds the child band's own line where the layout shows band expansion indicators; whether the band's rows show.</summary>
+		private bool AddChildBandLine(UltraGridRow row, RowsCollection childRows, List<object> lines)
+		{
+			if (this.displayLayout.BandExpansionIndicators != BandExpansionIndicators.Show || row.IsGroupByRow || childRows.Count == 0 || childRows.Band.HiddenResolved)
+				return true;
+			lines.Add(new ChildBandLine(childRows));
+			return this.expandedChildBands.Contains(childRows);
+		}
+
+		private bool DrawChildBandLine(Graphics graphics, List<object> lines, int index, TextFormatFlags flags)
+		{
+			ChildBandLine line = lines[index] as ChildBandLine;
+			if (line == null)
+				return false;
+			int y = this.LineTop(index), indent = this.RowIndent(line.Rows.Band);
+			DrawExpansionIndicator(graphics, new Rectangle(indent - BandIndent + 3, y + (this.LineHeight - 9) / 2, 9, 9), this.expandedChildBands.Contains(line.Rows));
+			TextRenderer.DrawText(graphics, ShownCaption(line.Rows.Band.Header), this.Font, new Rectangle(indent + 3, y, System.Math.Max(0, this.RowsAreaWidth - indent - 3), this.LineHeight), SystemColors.ControlText, flags);
+			return true;
+		}
+
+		/// <summary>A left press on a child band line's expansion indicator shows or hides the band's rows.</summary>
+		private bool OnChildBandLineMouseDown(Point point)
+		{
+			int y;
+			ChildBandLine line = this.GetLineAt(point, out y) as ChildBandLine;
+			if (line == null || point.X >= this.RowIndent(line.Rows.Band) || point.X < this.RowIndent(line.Rows.Band) - BandIndent)
+				return false;
+			this.EndCellEdit(true);
+			if (!this.expandedChildBands.Remove(line.Rows))
+				this.expandedChildBands.Add(line.Rows);
+			this.Invalidate();
+			return true;
+		}
+
+		/// <summary>The line of a child band under its parent row.</summary>
+		private sealed class ChildBandLine : RowsLine
+		{
+			internal ChildBandLine(RowsCollection rows)
+				: base(rows)
+			{
+			}
 		}
 
 		/// <summary>The line of a band's header above its column headers.</summary>

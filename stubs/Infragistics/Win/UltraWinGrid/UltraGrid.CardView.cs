@@ -35,7 +35,7 @@ namespace Infragistics.Win.UltraWinGrid
 			for (int i = 0; i < lines.Count; i++)
 			{
 				UltraGridCardArea area = lines[i] as UltraGridCardArea;
-				if (area == null && lines[i] is UltraGridRow)
+				if (area == null && lines[i] is UltraGridRow && !IsNextHeaderLine(lines, i))
 					yield return (UltraGridRow)lines[i];
 				else if (area != null && (i == 0 || lines[i - 1] != area))
 					foreach (UltraGridRow row in area.CardRows)

@@ -43,10 +43,12 @@ namespace Infragistics.Win.UltraWinGrid
 			this.Invalidate();
 		}
 
-		/// <summary>The colour a row's appearance sets, else its band's or the layout's alternate row appearance on every second row (Empty: none).</summary>
+		/// <summary>The colour a row's appearance sets, else a fixed row's fixed row appearances, else its band's or the layout's alternate row appearance on every second row (Empty: none).</summary>
 		private Color RowColor(UltraGridRow row, bool back)
 		{
 			Color color = back ? row.Appearance.BackColor : row.Appearance.ForeColor;
+			if (color.IsEmpty)
+				color = this.FixedRowColor(row, back);
 			if (color.IsEmpty && row.Index % 2 == 1)
 				foreach (UltraGridOverride settings in new[] { row.Band.Override, this.displayLayout.Override })
 					if (color.IsEmpty && settings != null)
@@ -105,24 +107,25 @@ namespace Infragistics.Win.UltraWinGrid
 					graphics.FillRectangle(brush, this.ClientRectangle);
 		}
 
-		/// <summary>The width of the band's row selectors: shown unless the band's, else the layout's RowSelectors is False.</summary>
+		/// <summary>The width of the band's row selectors: shown unless the band's, else the layout's RowSelectors is False; twice as wide where they hold the fixed row button.</summary>
 		private int RowSelectorWidth(UltraGridBand band)
 		{
 			DefaultableBoolean show = band.Override.RowSelectors != DefaultableBoolean.Default ? band.Override.RowSelectors : this.displayLayout.Override.RowSelectors;
-			return show != DefaultableBoolean.False ? Infragistics.Win.Touch.UltraTouchProvider.Scale(this, BandIndent) : 0;
+			return show != DefaultableBoolean.False ? Infragistics.Win.Touch.UltraTouchProvider.Scale(this, BandIndent * (this.ShowsFixedRowButton(band) ? 2 : 1)) : 0;
 		}
 
-		/// <summary>A row's selector left of its cells, in its selector appearance's back colour, marked where the row is active.</summary>
-		private void DrawRowSelector(Graphics graphics, UltraGridRow row, int x, int y)
+		/// <summary>A row's selector left of its cells, in its selector appearance's back colour (a fixed row's in the fixed row selector appearance's), marked where the row is active, with the fixed row button where the band shows it.</summary>
+		private void DrawRowSelector(Graphics graphics, UltraGridRow row, int x, int y, int height)
 		{
 			int width = this.RowSelectorWidth(row.Band);
 			if (width == 0)
 				return;
-			Rectangle box = new Rectangle(x, y, width, this.LineHeight);
+			Rectangle box = new Rectangle(x, y, width, height);
 			// A row in error has its selector in the data error row selector appearance's colour, with the error mark.
 			bool inError = this.RowDataError(row) != null;
 			Color errorBack = inError ? this.DataErrorAppearanceColor(row.Band, o => o.DataErrorRowSelectorAppearance, true) : Color.Empty;
-			using (Brush back = new SolidBrush(!errorBack.IsEmpty ? errorBack : row.RowSelectorAppearance.BackColor.IsEmpty ? SystemColors.Control : row.RowSelectorAppearance.BackColor))
+			Color fixedBack = this.IsFixed(row) ? this.displayLayout.Override.FixedRowSelectorAppearance.BackColor : Color.Empty;
+			using (Brush back = new SolidBrush(!errorBack.IsEmpty ? errorBack : !row.RowSelectorAppearance.BackColor.IsEmpty ? row.RowSelectorAppearance.BackColor : fixedBack.IsEmpty ? SystemColors.Control : fixedBack))
 				graphics.FillRectangle(back, box);
 			graphics.DrawRectangle(SystemPens.ControlDark, box.X, box.Y, box.Width - 1, box.Height - 1);
 			if (inError)
@@ -132,6 +135,7 @@ namespace Infragistics.Win.UltraWinGrid
 				int middle = box.Y + box.Height / 2;
 				graphics.FillPolygon(SystemBrushes.ControlText, new[] { new Point(box.X + 5, middle - 4), new Point(box.X + 5, middle + 4), new Point(box.X + 9, middle) });
 			}
+			this.DrawFixedRowButton(graphics, row, y);
 		}
 
 		/// <summary>The line under a row of a band whose AutoPreviewEnabled is on: the text of the band's AutoPreviewField cell.</summary>
@@ -184,7 +188,7 @@ namespace Infragistics.Win.UltraWinGrid
 					continue;
 				AutoPreviewLine preview = lines[i] as AutoPreviewLine;
 				UltraGridRow row = preview != null ? preview.Row : lines[i] as UltraGridRow;
-				if (row == null || row.IsGroupByRow)
+				if (row == null || row.IsGroupByRow || IsNextHeaderLine(lines, i))
 					continue;
 				int selector = this.RowSelectorWidth(row.Band);
 				if (preview != null)
@@ -203,7 +207,7 @@ namespace Infragistics.Win.UltraWinGrid
 				foreach (UIElement child in gridElement.ChildElements)
 					if (child is RowUIElement && ((RowUIElement)child).Row == row)
 					{
-						child.ChildElements.Add(new RowSelectorUIElement(child) { PrimaryContext = row, Rect = new Rectangle(this.RowIndent(row.Band), y, selector, this.LineHeight) });
+						child.ChildElements.Add(new RowSelectorUIElement(child) { PrimaryContext = row, Rect = new Rectangle(this.RowIndent(row.Band), y, selector, child.Rect.Height) });
 						break;
 					}
 			}
@@ -221,7 +225,7 @@ namespace Infragistics.Win.UltraWinGrid
 				for (int i = 0; i < lines.Count; i++)
 				{
 					UltraGridRow row = lines[i] as UltraGridRow;
-					if (row == null || row.IsGroupByRow || row.ParentRow == null)
+					if (row == null || row.IsGroupByRow || row.ParentRow == null || IsNextHeaderLine(lines, i))
 						continue;
 					int parent = lines.IndexOf(row.ParentRow);
 					if (parent < 0)

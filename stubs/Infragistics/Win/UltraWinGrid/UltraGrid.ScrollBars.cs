@@ -43,8 +43,8 @@ namespace Infragistics.Win.UltraWinGrid
 			this.vScrollBar.Width = look != null && look.VerticalScrollBarWidth > 0 ? look.VerticalScrollBarWidth : Infragistics.Win.Touch.UltraTouchProvider.Scale(this, SystemInformation.VerticalScrollBarWidth);
 			if (needed)
 			{
-				// The bar scrolls the lines below those that stay in view, a page at a time.
-				int fixedHeight = this.fixedLineCount * this.LineHeight;
+				// The bar scrolls the lines between those that stay in view, a page at a time.
+				int fixedHeight = this.FixedTopHeight + this.FixedBottomHeight;
 				this.vScrollBar.SmallChange = this.LineHeight;
 				this.vScrollBar.LargeChange = Math.Max(1, this.RowsAreaHeight - fixedHeight);
 				this.vScrollBar.Maximum = linesHeight - fixedHeight - 1;

@@ -354,6 +354,9 @@ namespace Infragistics.Win.UltraWinGrid
 					previous.HasPendingUpdate = false;
 					previous.Update();
 				}
+				// The active cell doesn't stay in the row left behind.
+				if (this.activeCell != null && this.activeCell.Row != value)
+					this.ActiveCell = null;
 				this.activeRow = value;
 				this.Invalidate();
 				if (value == null)
@@ -980,7 +983,7 @@ namespace Infragistics.Win.UltraWinGrid
 			return printSummarySettings;
 		}
 
-		// Plain drawing: one text line of fixed height per shown row (an expanded row's child rows
+		// Plain drawing: one text line of fixed height per shown row (more where a row sizes to its multiline cells; an expanded row's child rows
 		// follow it, indented by band), its shown cells side by side sharing the width; a line of
 		// column captions above the rows of a band that shows column headers. The mouse wheel
 		// scrolls.
@@ -1013,7 +1016,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The height of all the grid's lines (what a grid that draws a cell needs to show its rows).</summary>
 		internal int ContentHeight
 		{
-			get { return this.GetLines().Count * this.LineHeight + 2; }
+			get { this.GetLines(); return this.LinesHeight + 2; }
 		}
 
 		/// <summary>The lines shown, top to bottom: a RowsCollection stands for the caption line of its band, an UltraGridRow for a row, a List&lt;SummaryValue&gt; for a summary line.</summary>
@@ -1023,41 +1026,53 @@ namespace Infragistics.Win.UltraWinGrid
 			this.AddGroupByBoxLines(lines);
 			this.AddAddNewBoxLines(lines);
 			AddLines(this.rows, lines);
-			this.scrollOffset = Math.Max(0, Math.Min(this.scrollOffset, lines.Count * this.LineHeight - this.RowsAreaHeight));
+			this.LayOutLines(lines);
+			this.scrollOffset = Math.Max(0, Math.Min(this.scrollOffset, this.LinesHeight - this.RowsAreaHeight));
 			// The top lines stay in view while the rows scroll under them (where they leave room for the rows).
 			this.fixedLineCount = 0;
 			while (this.fixedLineCount < lines.Count && this.StaysInView(lines[this.fixedLineCount]))
 				this.fixedLineCount++;
-			if (this.fixedLineCount * this.LineHeight >= this.RowsAreaHeight)
+			if (this.FixedTopHeight + this.FixedBottomHeight >= this.RowsAreaHeight)
+			{
 				this.fixedLineCount = 0;
+				this.fixedBottomStart = lines.Count;
+			}
 			return lines;
 		}
 
 		/// <summary>How many of the top lines stay in view.</summary>
 		private int fixedLineCount;
 
-		/// <summary>Whether a top line stays in view: the group-by and add-new boxes, the top band's headers and filter row, an add row fixed on top.</summary>
+		/// <summary>Whether a top line stays in view: the group-by and add-new boxes, the top band's headers and filter row, an add row fixed on top, its rows fixed on top.</summary>
 		private bool StaysInView(object line)
 		{
 			if (line is GroupByBox || line is AddNewBox || line == this.rows || line == this.rows.FilterRow)
 				return true;
 			if ((line is GroupHeaderLine || line is FilterOperatorLine || line is BandHeaderLine) && ((RowsLine)line).Rows == this.rows)
 				return true;
+			if (line is UltraGridRow && ((UltraGridRow)line).ParentCollection == this.rows && this.IsFixed((UltraGridRow)line) && !this.FixesOnBottom(this.rows.Band))
+				return true;
 			return line != null && (line == this.rows.TemplateAddRow || line == this.rows.AddRow) && this.GetAllowAddNew(this.rows.Band) == AllowAddNew.FixedAddRowOnTop;
 		}
 
-		/// <summary>The top of the line at the index: a line that stays in view at its place, the others scrolled.</summary>
+		/// <summary>The top of the line at the index (LayOutLines): a line that stays in view at its place (the bottom ones at the bottom), the others scrolled.</summary>
 		private int LineTop(int index)
 		{
-			return index * this.LineHeight - (index < this.fixedLineCount ? 0 : this.scrollOffset);
+			if (index >= this.lineTops.Length)
+				return this.LinesHeight - this.scrollOffset;
+			if (index >= this.fixedBottomStart && this.FixedBottomHeight > 0)
+				return this.lineTops[index] + this.RowsAreaHeight - this.LinesHeight;
+			return this.lineTops[index] - (index < this.fixedLineCount ? 0 : this.scrollOffset);
 		}
 
-		/// <summary>The index of the line at y (-1 above the lines).</summary>
+		/// <summary>The index of the line at y, the space round it included (-1 above the lines, their count below them).</summary>
 		private int LineIndexAt(int y)
 		{
-			if (y >= 0 && y < this.fixedLineCount * this.LineHeight)
-				return y / this.LineHeight;
-			return y + this.scrollOffset < 0 ? -1 : (y + this.scrollOffset) / this.LineHeight;
+			int top = y >= 0 && y < this.FixedTopHeight ? y : this.FixedBottomHeight > 0 && y >= this.RowsAreaHeight - this.FixedBottomHeight ? y - this.RowsAreaHeight + this.LinesHeight : y + this.scrollOffset;
+			if (top < 0)
+				return -1;
+			int index = Array.BinarySearch(this.spaceTops, top);
+			return Math.Min(index >= 0 ? index : ~index - 1, this.lineTops.Length);
 		}
 
 		private void AddLines(RowsCollection rows, List<object> lines)
@@ -1090,19 +1105,46 @@ namespace Infragistics.Win.UltraWinGrid
 				lines.Add(rows.AddRow ?? rows.TemplateAddRow);
 			// A summary line (a List<SummaryValue>) lists the summaries shown on it.
 			lines.AddRange(rows.SummaryValues.GetLines(true));
-			foreach (UltraGridRow row in rows)
+			List<KeyValuePair<UltraGridColumn, Rectangle>> multiLine = this.AutoSizedMultiLineCells(rows.Band);
+			foreach (UltraGridRow row in this.RowsInShownOrder(rows))
 			{
 				if (row.HiddenResolved || (addRow && row == rows.AddRow))
 					continue;
-				lines.Add(row);
+				// A row sized to its content takes as many lines as its multiline cells' wrapped text needs.
+				for (int rowLine = this.RowLineCount(row, multiLine); rowLine > 0; rowLine--)
+					lines.Add(row);
 				AddAutoPreviewLine(row, lines);
 				if (row.Expanded)
 					foreach (RowsCollection childRows in row.ChildRowsCollections)
-						AddLines(childRows, lines);
+						if (this.AddChildBandLine(row, childRows, lines))
+							AddLines(childRows, lines);
 			}
 			if (addRow && !addRowOnTop)
 				lines.Add(rows.AddRow ?? rows.TemplateAddRow);
 			lines.AddRange(rows.SummaryValues.GetLines(false));
+		}
+
+		/// <summary>The bounds of the band's shown multiline (CellMultiLine) cells where its (else the layout's) RowSizing sizes rows to their content; none otherwise.</summary>
+		private List<KeyValuePair<UltraGridColumn, Rectangle>> AutoSizedMultiLineCells(UltraGridBand band)
+		{
+			RowSizing sizing = band.Override.RowSizing != RowSizing.Default ? band.Override.RowSizing : this.displayLayout.Override.RowSizing;
+			if ((sizing != RowSizing.AutoFixed && sizing != RowSizing.AutoFree) || !band.Columns.Cast<UltraGridColumn>().Any(c => c.CellMultiLineResolved == DefaultableBoolean.True))
+				return new List<KeyValuePair<UltraGridColumn, Rectangle>>();
+			return this.GetCellBounds(band, 0).Where(c => c.Key.CellMultiLineResolved == DefaultableBoolean.True).ToList();
+		}
+
+		/// <summary>The lines the row takes: enough for the wrapped text of its tallest multiline cell (up to RowSizingAutoMaxLines text lines where set), at least one.</summary>
+		private int RowLineCount(UltraGridRow row, List<KeyValuePair<UltraGridColumn, Rectangle>> multiLine)
+		{
+			int maxLines = row.Band.Override.RowSizingAutoMaxLines > 0 ? row.Band.Override.RowSizingAutoMaxLines : this.displayLayout.Override.RowSizingAutoMaxLines;
+			int height = 0;
+			foreach (KeyValuePair<UltraGridColumn, Rectangle> cell in multiLine)
+			{
+				int text = TextRenderer.MeasureText(row.Cells[cell.Key].Text, this.Font, new Size(Math.Max(1, cell.Value.Width - 6), 0), TextFormatFlags.WordBreak | TextFormatFlags.NoPrefix | TextFormatFlags.NoPadding).Height;
+				height = Math.Max(height, maxLines > 0 ? Math.Min(text, maxLines * this.Font.Height) : text);
+			}
+			// A text line is Font.Height and a little; a grid line is 6 higher.
+			return Math.Max(1, (height + 4 + this.LineHeight - 1) / this.LineHeight);
 		}
 
 		/// <summary>The bounds of the band's shown columns (ordered by visible position) on the line at y: a button column is two lines wide, a column whose width was set is that wide, the others share the rest.</summary>
@@ -1149,6 +1191,13 @@ namespace Infragistics.Win.UltraWinGrid
 				bounds.Add(new KeyValuePair<UltraGridColumn, Rectangle>(column, new Rectangle(left, y, Math.Max(0, x + columnWidth - left), this.LineHeight)));
 				x += columnWidth;
 			}
+			// ExtendLastColumn widens the last column of a line that ends short of the grid's edge to that edge.
+			if (this.displayLayout.AutoFitStyle == AutoFitStyle.ExtendLastColumn && bounds.Count > 0 && x < this.RowsAreaWidth)
+			{
+				Rectangle last = bounds[bounds.Count - 1].Value;
+				bounds[bounds.Count - 1] = new KeyValuePair<UltraGridColumn, Rectangle>(bounds[bounds.Count - 1].Key, new Rectangle(last.X, y, last.Width + this.RowsAreaWidth - x, last.Height));
+				x = this.RowsAreaWidth;
+			}
 			this.linesWidth = Math.Max(this.linesWidth, x + this.hScrollOffset);
 			// When the line is wider than the grid, the columns fixed on the right stay at its right edge and the others scroll under them.
 			int fixedRight = 0;
@@ -1188,9 +1237,9 @@ namespace Infragistics.Win.UltraWinGrid
 			{
 				int y = this.LineTop(i);
 				UltraGridRow row = lines[i] as UltraGridRow;
-				if (row == null || row.IsGroupByRow || y + this.LineHeight < 0 || y > this.ClientSize.Height || (i >= this.fixedLineCount && y + this.LineHeight <= this.fixedLineCount * this.LineHeight))
+				if (row == null || row.IsGroupByRow || IsNextHeaderLine(lines, i) || y + this.LineHeight < 0 || y > this.ClientSize.Height || (i >= this.fixedLineCount && y + this.LineHeight <= this.FixedTopHeight) || (i < this.fixedBottomStart && y >= this.RowsAreaHeight - this.FixedBottomHeight))
 					continue;
-				shown.Add(new KeyValuePair<UltraGridRow, List<KeyValuePair<UltraGridColumn, Rectangle>>>(row, this.GetCellBounds(row.Band, y)));
+				shown.Add(new KeyValuePair<UltraGridRow, List<KeyValuePair<UltraGridColumn, Rectangle>>>(row, this.GetRowCellBounds(lines, i, row.Band)));
 			}
 			return shown;
 		}
@@ -1203,7 +1252,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (index < 0)
 				return this.GetCardRect(row, lines);
 			int indent = row is UltraGridGroupByRow ? this.GroupByRowLeft((UltraGridGroupByRow)row) : this.RowIndent(row.Band);
-			return new Rectangle(indent, this.LineTop(index), this.ClientSize.Width - indent, this.LineHeight);
+			return new Rectangle(indent, this.LineTop(index), this.ClientSize.Width - indent, HeaderLineCount(lines, index) * this.LineHeight);
 		}
 
 		/// <summary>The bounds of the shown cell, or null when its row is not shown.</summary>
@@ -1213,7 +1262,7 @@ namespace Infragistics.Win.UltraWinGrid
 			int index = lines.IndexOf(cell.Row);
 			if (index < 0)
 				return this.GetCardCellRect(cell, lines);
-			foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(cell.Row.Band, this.LineTop(index)))
+			foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetRowCellBounds(lines, index, cell.Row.Band))
 				if (bounds.Key == cell.Column)
 					return bounds.Value;
 			return null;
@@ -1223,11 +1272,11 @@ namespace Infragistics.Win.UltraWinGrid
 		private UltraGridCell GetCellFromPoint(Point point)
 		{
 			List<object> lines = this.GetLines();
-			int index = this.LineIndexAt(point.Y);
+			int index = RowStart(lines, this.LineIndexAt(point.Y));
 			UltraGridRow row = index >= 0 && index < lines.Count ? lines[index] as UltraGridRow : null;
 			if (row == null || row.IsGroupByRow)
 				return this.GetCardCellAt(point);
-			foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(row.Band, this.LineTop(index)))
+			foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetRowCellBounds(lines, index, row.Band))
 			{
 				UltraGridCell cell = row.Cells[bounds.Key];
 				if (bounds.Value.Contains(point) && !cell.Hidden)
@@ -1252,13 +1301,28 @@ namespace Infragistics.Win.UltraWinGrid
 			return headers;
 		}
 
-		/// <summary>Whether the line is a second or later line of a band's headers (ColHeaderLines).</summary>
+		/// <summary>Whether the line is a second or later line of a band's headers (ColHeaderLines) or of a row that takes several lines.</summary>
 		private static bool IsNextHeaderLine(List<object> lines, int index)
 		{
-			return index > 0 && lines[index] is RowsCollection && lines[index - 1] == lines[index];
+			return index > 0 && (lines[index] is RowsCollection || lines[index] is UltraGridRow) && lines[index - 1] == lines[index];
 		}
 
-		/// <summary>How many lines the headers starting at the line take.</summary>
+		/// <summary>The first line of the row whose line is at the index (any other line's own index).</summary>
+		private static int RowStart(List<object> lines, int index)
+		{
+			while (index > 0 && index < lines.Count && lines[index] is UltraGridRow && lines[index - 1] == lines[index])
+				index--;
+			return index;
+		}
+
+		/// <summary>The bounds of the row's cells on the line at the index, as high as the lines the row takes.</summary>
+		private List<KeyValuePair<UltraGridColumn, Rectangle>> GetRowCellBounds(List<object> lines, int index, UltraGridBand band)
+		{
+			int height = HeaderLineCount(lines, index) * this.LineHeight;
+			return this.GetCellBounds(band, this.LineTop(index)).Select(c => new KeyValuePair<UltraGridColumn, Rectangle>(c.Key, new Rectangle(c.Value.X, c.Value.Y, c.Value.Width, height))).ToList();
+		}
+
+		/// <summary>How many lines the headers or the row starting at the line take.</summary>
 		private static int HeaderLineCount(List<object> lines, int index)
 		{
 			int count = 1;
@@ -1332,14 +1396,16 @@ namespace Infragistics.Win.UltraWinGrid
 			this.DrawImageBackground(e.Graphics);
 			List<object> lines = this.GetLines();
 			// The vertical scroll bar comes or goes before the columns are laid out beside it.
-			this.UpdateVerticalScrollBar(lines.Count * this.LineHeight);
+			this.UpdateVerticalScrollBar(this.LinesHeight);
 			TextFormatFlags flags = TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix;
 			Region clip = e.Graphics.Clip;
 			for (int i = 0; i < lines.Count; i++)
 			{
-				// The scrolled lines are drawn below the lines that stay in view.
-				if (i == this.fixedLineCount && i > 0)
-					e.Graphics.SetClip(new Rectangle(0, i * this.LineHeight, this.ClientSize.Width, Math.Max(0, this.ClientSize.Height - i * this.LineHeight)), System.Drawing.Drawing2D.CombineMode.Intersect);
+				// The scrolled lines are drawn between the lines that stay in view at the top and those at the bottom.
+				if (i == this.fixedLineCount && (i > 0 || this.FixedBottomHeight > 0))
+					e.Graphics.SetClip(new Rectangle(0, this.FixedTopHeight, this.ClientSize.Width, Math.Max(0, (this.FixedBottomHeight > 0 ? this.RowsAreaHeight - this.FixedBottomHeight : this.ClientSize.Height) - this.FixedTopHeight)), System.Drawing.Drawing2D.CombineMode.Intersect);
+				if (i == this.fixedBottomStart && this.FixedBottomHeight > 0)
+					e.Graphics.Clip = clip;
 				if (lines[i] is UltraGridCardArea)
 				{
 					this.DrawCardArea(e.Graphics, lines, i);
@@ -1347,11 +1413,12 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 				if (this.DrawGroupByLine(e.Graphics, lines, i) || this.DrawAddNewBoxLine(e.Graphics, lines, i))
 					continue;
-				if (this.DrawFilterOperatorLine(e.Graphics, lines, i, flags) || this.DrawGroupHeaderLine(e.Graphics, lines, i, flags) || this.DrawBandHeaderLine(e.Graphics, lines, i, flags))
+				if (this.DrawFilterOperatorLine(e.Graphics, lines, i, flags) || this.DrawGroupHeaderLine(e.Graphics, lines, i, flags) || this.DrawBandHeaderLine(e.Graphics, lines, i, flags) || this.DrawChildBandLine(e.Graphics, lines, i, flags))
 					continue;
 				int y = this.LineTop(i);
-				if (y + this.LineHeight < 0 || y > this.ClientSize.Height)
+				if (y + HeaderLineCount(lines, i) * this.LineHeight < 0 || y > this.ClientSize.Height)
 					continue;
+				this.DrawLineSeparators(e.Graphics, lines, i, y);
 				List<SummaryValue> summaryLine = lines[i] as List<SummaryValue>;
 				if (summaryLine != null)
 				{
@@ -1380,25 +1447,18 @@ namespace Infragistics.Win.UltraWinGrid
 				Color rowAlphaBack = row != null && row.ListObject != null ? this.AlphaLevelBackColor(band, o => o.RowAppearance, SystemColors.Window) : Color.Empty;
 				if (!rowAlphaBack.IsEmpty)
 					using (Brush fill = new SolidBrush(rowAlphaBack))
-						e.Graphics.FillRectangle(fill, this.RowIndent(band), y, this.RowsAreaWidth, this.LineHeight);
+						e.Graphics.FillRectangle(fill, this.RowIndent(band), y, this.RowsAreaWidth, HeaderLineCount(lines, i) * this.LineHeight);
 				// An empty filter row shows the layout's prompt.
 				if (filterRow && this.DrawFilterRowPrompt(e.Graphics, row, y, flags))
 					continue;
 				if (row != null && !filterRow && IsTemplateRow(row) && this.DrawTemplateAddRowPrompt(e.Graphics, row, y, flags))
 					continue;
 				if (row != null && !filterRow)
-					this.DrawRowSelector(e.Graphics, row, this.RowIndent(band), y);
+					this.DrawRowSelector(e.Graphics, row, this.RowIndent(band), y, HeaderLineCount(lines, i) * this.LineHeight);
 				if (row != null && this.ShowsExpansionIndicator(row))
-				{
-					Rectangle box = this.ExpansionIndicatorRect(row, y);
-					e.Graphics.FillRectangle(SystemBrushes.Window, box);
-					e.Graphics.DrawRectangle(SystemPens.ControlDark, box);
-					e.Graphics.DrawLine(SystemPens.ControlText, box.Left + 2, box.Top + 4, box.Right - 2, box.Top + 4);
-					if (!row.Expanded)
-						e.Graphics.DrawLine(SystemPens.ControlText, box.Left + 4, box.Top + 2, box.Left + 4, box.Bottom - 2);
-				}
-				// Headers of several lines are that much higher, their captions wrapped.
-				int headerLines = captionRows != null ? HeaderLineCount(lines, i) : 1;
+					DrawExpansionIndicator(e.Graphics, this.ExpansionIndicatorRect(row, y), row.Expanded);
+				// Headers and rows of several lines are that much higher, their captions (a row's multiline cells' text) wrapped.
+				int headerLines = HeaderLineCount(lines, i);
 				foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(band, y))
 				{
 					Rectangle cellBounds = bounds.Value;
@@ -1546,19 +1606,19 @@ namespace Infragistics.Win.UltraWinGrid
 					bool inError = this.CellDataError(cell) != null;
 					if (inError)
 						textBounds.Width = Math.Max(0, DataErrorMarkRect(cellBounds).Left - textBounds.X);
-					TextRenderer.DrawText(e.Graphics, cell.Text, this.Font, textBounds, highlighted ? (rowActive ? highlightFore : SystemColors.HighlightText) : fore, flags);
+					TextRenderer.DrawText(e.Graphics, cell.Text, this.Font, textBounds, highlighted ? (rowActive ? highlightFore : SystemColors.HighlightText) : fore, headerLines > 1 && bounds.Key.CellMultiLineResolved == DefaultableBoolean.True ? (flags & ~TextFormatFlags.SingleLine) | TextFormatFlags.WordBreak : flags);
 					if (inError)
 						DrawDataErrorMark(e.Graphics, cellBounds);
 				}
 				if (row != null)
-					e.Graphics.DrawLine(SystemPens.ControlLight, this.RowIndent(band), y + this.LineHeight - 1, this.ClientSize.Width, y + this.LineHeight - 1);
+					e.Graphics.DrawLine(SystemPens.ControlLight, this.RowIndent(band), y + headerLines * this.LineHeight - 1, this.ClientSize.Width, y + headerLines * this.LineHeight - 1);
 			}
 			this.DrawRowConnectors(e.Graphics, lines);
 			e.Graphics.Clip = clip;
 			this.DrawDataAreaFilter(e.Graphics);
 			this.DrawEmptyMessage(e.Graphics, this.LineTop(lines.Count));
 			this.UpdateHorizontalScrollBar();
-			this.UpdateVerticalScrollBar(lines.Count * this.LineHeight);
+			this.UpdateVerticalScrollBar(this.LinesHeight);
 		}
 
 		/// <summary>With no data source, no rows in it, or no row shown, draws the message enabled for that case (its text and image in its appearance) below the lines.</summary>
@@ -1628,6 +1688,11 @@ namespace Infragistics.Win.UltraWinGrid
 				this.Invalidate();
 				return;
 			}
+			if (e.Button == MouseButtons.Left && this.OnFixedRowButtonMouseDown(e.Location))
+			{
+				base.OnMouseDown(e);
+				return;
+			}
 			// A left press on a row's expansion indicator expands or collapses the row.
 			int lineY;
 			UltraGridRow lineRow = e.Button == MouseButtons.Left ? this.GetLineAt(e.Location, out lineY) as UltraGridRow : null;
@@ -1654,7 +1719,7 @@ namespace Infragistics.Win.UltraWinGrid
 				base.OnMouseDown(e);
 				return;
 			}
-			if (e.Button == MouseButtons.Left && (this.OnFilterOperatorLineMouseDown(e.Location) || this.OnGroupHeaderMouseDown(e.Location)))
+			if (e.Button == MouseButtons.Left && (this.OnFilterOperatorLineMouseDown(e.Location) || this.OnGroupHeaderMouseDown(e.Location) || this.OnChildBandLineMouseDown(e.Location)))
 			{
 				base.OnMouseDown(e);
 				return;
@@ -1706,7 +1771,13 @@ namespace Infragistics.Win.UltraWinGrid
 				CellClickAction clickAction = this.GetCellClickAction(cell.Column);
 				if ((IsFilterRow(cell.Row) || clickAction == CellClickAction.Default || clickAction == CellClickAction.Edit || clickAction == CellClickAction.EditAndSelectText)
 					&& this.BeginCellEdit(cell, null) && this.editControl is ComboBox && this.editAutoSuggest == null)
-					((ComboBox)this.editControl).DroppedDown = true;
+				{
+					// A drop-down's list drops down as the grid of its rows.
+					if (this.editControl is UltraDropDown.CellList)
+						((UltraDropDown.CellList)this.editControl).ShowList();
+					else
+						((ComboBox)this.editControl).DroppedDown = true;
+				}
 				this.Invalidate();
 			}
 			else if (e.Button == MouseButtons.Left)
@@ -1895,11 +1966,21 @@ namespace Infragistics.Win.UltraWinGrid
 			return new Rectangle(this.RowIndent(row.Band) - BandIndent + 3, y + (this.LineHeight - 9) / 2, 9, 9);
 		}
 
+		/// <summary>An expansion indicator: a box with a minus, a plus while collapsed.</summary>
+		private static void DrawExpansionIndicator(Graphics graphics, Rectangle box, bool expanded)
+		{
+			graphics.FillRectangle(SystemBrushes.Window, box);
+			graphics.DrawRectangle(SystemPens.ControlDark, box);
+			graphics.DrawLine(SystemPens.ControlText, box.Left + 2, box.Top + 4, box.Right - 2, box.Top + 4);
+			if (!expanded)
+				graphics.DrawLine(SystemPens.ControlText, box.Left + 4, box.Top + 2, box.Left + 4, box.Bottom - 2);
+		}
+
 		/// <summary>The line at the point (a RowsCollection for a caption line, an UltraGridRow for a row), or null.</summary>
 		private object GetLineAt(Point point, out int y)
 		{
 			List<object> lines = this.GetLines();
-			int index = this.LineIndexAt(point.Y);
+			int index = RowStart(lines, this.LineIndexAt(point.Y));
 			y = this.LineTop(index);
 			return index >= 0 && index < lines.Count ? lines[index] : null;
 		}
@@ -1944,7 +2025,8 @@ namespace Infragistics.Win.UltraWinGrid
 			Control control;
 			if (items != null)
 			{
-				ComboBox combo = new ComboBox { DropDownStyle = ComboBoxStyle.DropDownList };
+				ComboBox combo = !filterCell && cell.Column.ValueList is UltraDropDown ? new UltraDropDown.CellList((UltraDropDown)cell.Column.ValueList) : new ComboBox();
+				combo.DropDownStyle = ComboBoxStyle.DropDownList;
 				foreach (ValueListItem item in items)
 					combo.Items.Add(item);
 				combo.DisplayMember = "DisplayText";
@@ -1989,7 +2071,7 @@ namespace Infragistics.Win.UltraWinGrid
 			{
 				object value = cell.Value;
 				string text = filterCell ? this.GetFilterOperandText(cell.Row, cell.Column) : value == null || value is DBNull ? string.Empty : value.ToString();
-				TextBox box = new TextBox { BorderStyle = BorderStyle.FixedSingle, Text = typed ?? text };
+				TextBox box = new TextBox { BorderStyle = BorderStyle.FixedSingle, Multiline = !filterCell && bounds.Value.Height > this.LineHeight, Text = typed ?? text };
 				// The cell's text editor edits in this box while the cell is in edit mode (a spell checker reads it there).
 				EditorWithText textEditor = filterCell ? null : cell.EditorResolved as EditorWithText;
 				if (textEditor != null && textEditor.HostControl == null)
@@ -2009,7 +2091,7 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 			control.Bounds = filterCell ? this.FilterOperandRect(cell.Row, cell.Column, bounds.Value) : bounds.Value;
 			control.Font = this.Font;
-			// A list is as wide as its longest line (a drop-down grid's row shows all its columns).
+			// A list is as wide as its longest line.
 			ComboBox list = control as ComboBox;
 			if (list != null)
 				foreach (ValueListItem item in items)
@@ -2068,7 +2150,7 @@ namespace Infragistics.Win.UltraWinGrid
 			Infragistics.Win.UltraWinEditors.UltraComboEditor editor = (column.EditorComponent ?? column.EditorControl) as Infragistics.Win.UltraWinEditors.UltraComboEditor;
 			Func<AutoCompleteMode> mode = () => column.AutoCompleteMode != AutoCompleteMode.Default || editor == null ? column.AutoCompleteMode : editor.AutoCompleteMode;
 			Func<AutoSuggestFilterMode> filter = () => column.AutoSuggestFilterMode != AutoSuggestFilterMode.Default || editor == null ? column.AutoSuggestFilterMode : editor.AutoSuggestFilterMode;
-			// A value list (also a drop-down grid, whose list lines show all its columns) completes to its items' display texts.
+			// A value list (also a drop-down grid) completes to its items' display texts.
 			IValueList valueList = column.ValueList;
 			Func<IList<string>> texts = () => valueList != null ? Enumerable.Range(0, valueList.ItemCount).Select(i => valueList.GetText(i) ?? string.Empty).ToList() : items.Cast<ValueListItem>().Select(i => i.DisplayText ?? string.Empty).ToList();
 			AutoSuggestList suggest = new AutoSuggestList(combo, texts, mode, filter, () => column.ValueList as ValueList, (text, typed) =>
@@ -2157,10 +2239,10 @@ namespace Infragistics.Win.UltraWinGrid
 				this.editAutoSuggest.KeyPress(c, combo.Text, combo.SelectionStart, combo.SelectionLength);
 		}
 
-		/// <summary>A click on the edited cell's suggestions takes the focus for a moment: the edit goes on (the pick gives the focus back).</summary>
+		/// <summary>A click on the edited cell's suggestions, or into its drop-down's open list, takes the focus for a moment: the edit goes on (the pick gives the focus back).</summary>
 		private bool PickingSuggestion
 		{
-			get { return this.editAutoSuggest != null && this.editAutoSuggest.HasMouse; }
+			get { return (this.editAutoSuggest != null && this.editAutoSuggest.HasMouse) || (this.editControl is UltraDropDown.CellList && ((UltraDropDown.CellList)this.editControl).ListShown); }
 		}
 
 		/// <summary>While a list cell's suggestions show, Up, Down, Enter and Escape go to them (before the edit control's own keys).</summary>
@@ -2620,18 +2702,21 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			if (!this.IsHandleCreated || !this.Visible || this.ClientSize.Height < 2 * this.LineHeight)
 				return;
-			int index = this.GetLines().IndexOf(row);
+			List<object> lines = this.GetLines();
+			int index = lines.IndexOf(row);
 			if (index < 0)
 			{
 				this.ScrollCardIntoView(row);
 				return;
 			}
-			if (index < this.fixedLineCount)
+			if (index < this.fixedLineCount || index >= this.fixedBottomStart)
 				return;
-			if (this.LineTop(index) < this.fixedLineCount * this.LineHeight)
-				this.scrollOffset = (index - this.fixedLineCount) * this.LineHeight;
-			else if ((index + 1) * this.LineHeight > this.scrollOffset + this.RowsAreaHeight)
-				this.scrollOffset = (index + 1) * this.LineHeight - this.RowsAreaHeight;
+			// A row of several lines is scrolled into view whole.
+			int end = index + HeaderLineCount(lines, index) - 1;
+			if (this.LineTop(index) < this.FixedTopHeight)
+				this.scrollOffset = this.lineTops[index] - this.FixedTopHeight;
+			else if (this.LineTop(end) + this.LineHeight > this.RowsAreaHeight - this.FixedBottomHeight)
+				this.scrollOffset = this.lineTops[end] + this.LineHeight - this.RowsAreaHeight + this.FixedBottomHeight;
 			this.Invalidate();
 		}
 

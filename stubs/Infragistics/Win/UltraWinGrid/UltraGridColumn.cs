@@ -38,10 +38,11 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 		}
 
-		/// <summary>Like UltraGridColumn(key) with the designer's sort settings; the stand-in keeps only the key.</summary>
+		/// <summary>Like UltraGridColumn(key) with the designer's sort indicator (its band sorts by it once the column is added); the stand-in keeps the key and the indicator.</summary>
 		public UltraGridColumn(string key, int index, object valueList, int sortIndex, SortIndicator sortIndicator, bool hidden)
 			: this(key)
 		{
+			this.sortIndicator = sortIndicator;
 		}
 
 		/// <summary>The designer's list of sub-objects whose resources it applies; the stand-in only keeps it.</summary>

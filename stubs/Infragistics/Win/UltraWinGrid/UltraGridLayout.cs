@@ -22,7 +22,23 @@ namespace Infragistics.Win.UltraWinGrid
 			this.bands.Add(new UltraGridBand());
 		}
 
-		public AutoFitStyle AutoFitStyle { get; set; }
+		/// <summary>ResizeAllColumns fits the columns to the grid, ExtendLastColumn widens the last one to its edge (a change shows at once); leaving ResizeAllColumns keeps the widths it gave the columns.</summary>
+		public AutoFitStyle AutoFitStyle
+		{
+			get { return this.autoFitStyle; }
+			set
+			{
+				if (this.autoFitStyle == AutoFitStyle.ResizeAllColumns && value != AutoFitStyle.ResizeAllColumns)
+					foreach (UltraGridBand band in this.bands)
+						foreach (UltraGridColumn column in band.Columns)
+							if (column.ShownWidth > 0 && !column.Hidden)
+								column.Width = column.Width;
+				this.autoFitStyle = value;
+				if (this.Grid != null)
+					this.Grid.Invalidate();
+			}
+		}
+		private AutoFitStyle autoFitStyle;
 
 		/// <summary>The older switch for AutoFitStyle: true resizes all columns to fit.</summary>
 		public bool AutoFitColumns

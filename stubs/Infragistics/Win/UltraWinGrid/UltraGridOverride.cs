@@ -8,8 +8,10 @@ namespace Infragistics.Win.UltraWinGrid
 		private SummaryDisplayAreas summaryDisplayArea;
 		public Appearance GroupBySummaryValueAppearance { get; set; } = new Appearance();
 		public GroupBySummaryDisplayStyle GroupBySummaryDisplayStyle { get; set; }
-		public int SummaryFooterSpacingBefore { get; set; }
-		public int SummaryFooterSpacingAfter { get; set; }
+		public int SummaryFooterSpacingBefore { get { return this.summaryFooterSpacingBefore; } set { this.summaryFooterSpacingBefore = value; this.Repaint(); } }
+		private int summaryFooterSpacingBefore;
+		public int SummaryFooterSpacingAfter { get { return this.summaryFooterSpacingAfter; } set { this.summaryFooterSpacingAfter = value; this.Repaint(); } }
+		private int summaryFooterSpacingAfter;
 		public Appearance SummaryFooterCaptionAppearance { get; set; } = new Appearance();
 		public UIElementBorderStyle BorderStyleSummaryValue { get; set; }
 		public UIElementBorderStyle BorderStyleSummaryFooterCaption { get; set; }
@@ -34,10 +36,14 @@ namespace Infragistics.Win.UltraWinGrid
 		public UIElementBorderStyle BorderStyleFilterRow { get; set; }
 		public UIElementBorderStyle BorderStyleFilterCell { get; set; }
 		public UIElementBorderStyle BorderStyleFilterOperator { get; set; }
-		public int FilterRowSpacingBefore { get; set; }
-		public int FilterRowSpacingAfter { get; set; }
-		public FixedRowStyle FixedRowStyle { get; set; }
-		public FixedRowSortOrder FixedRowSortOrder { get; set; }
+		public int FilterRowSpacingBefore { get { return this.filterRowSpacingBefore; } set { this.filterRowSpacingBefore = value; this.Repaint(); } }
+		private int filterRowSpacingBefore;
+		public int FilterRowSpacingAfter { get { return this.filterRowSpacingAfter; } set { this.filterRowSpacingAfter = value; this.Repaint(); } }
+		private int filterRowSpacingAfter;
+		public FixedRowStyle FixedRowStyle { get { return this.fixedRowStyle; } set { this.fixedRowStyle = value; this.Repaint(); } }
+		private FixedRowStyle fixedRowStyle;
+		public FixedRowSortOrder FixedRowSortOrder { get { return this.fixedRowSortOrder; } set { this.fixedRowSortOrder = value; this.Repaint(); } }
+		private FixedRowSortOrder fixedRowSortOrder;
 		public int FixedRowsLimit { get; set; }
 		public Appearance FixedRowAppearance { get; set; } = new Appearance();
 		public Appearance FixedRowCellAppearance { get; set; } = new Appearance();
@@ -101,7 +107,8 @@ namespace Infragistics.Win.UltraWinGrid
 			this.Repaint();
 		}
 		public AllowColSwapping AllowColSwapping { get; set; }
-		public FixedRowIndicator FixedRowIndicator { get; set; }
+		public FixedRowIndicator FixedRowIndicator { get { return this.fixedRowIndicator; } set { this.fixedRowIndicator = value; this.Repaint(); } }
+		private FixedRowIndicator fixedRowIndicator;
 		public int DefaultColWidth { get; set; }
 		public AllowMultiCellOperation AllowMultiCellOperations { get; set; }
 		public AllowAddNew AllowAddNew { get; set; }
@@ -218,12 +225,18 @@ namespace Infragistics.Win.UltraWinGrid
 		public int RowSelectorWidth { get; set; }
 		public DefaultableBoolean SummaryFooterCaptionVisible { get; set; }
 		public UIElementBorderStyle BorderStyleSummaryFooter { get; set; }
-		public UIElementBorderStyle BorderStyleSpecialRowSeparator { get; set; }
+		public UIElementBorderStyle BorderStyleSpecialRowSeparator { get { return this.borderStyleSpecialRowSeparator; } set { this.borderStyleSpecialRowSeparator = value; this.Repaint(); } }
+		private UIElementBorderStyle borderStyleSpecialRowSeparator;
 		public string TemplateAddRowPrompt { get; set; }
-		public int TemplateAddRowSpacingAfter { get; set; }
-		public int TemplateAddRowSpacingBefore { get; set; }
-		public SpecialRowSeparator SpecialRowSeparator { get; set; }
-		public int SpecialRowSeparatorHeight { get; set; }
+		public int TemplateAddRowSpacingAfter { get { return this.templateAddRowSpacingAfter; } set { this.templateAddRowSpacingAfter = value; this.Repaint(); } }
+		private int templateAddRowSpacingAfter;
+		public int TemplateAddRowSpacingBefore { get { return this.templateAddRowSpacingBefore; } set { this.templateAddRowSpacingBefore = value; this.Repaint(); } }
+		private int templateAddRowSpacingBefore;
+		public SpecialRowSeparator SpecialRowSeparator { get { return this.specialRowSeparator; } set { this.specialRowSeparator = value; this.Repaint(); } }
+		private SpecialRowSeparator specialRowSeparator;
+		/// <summary>-1 (the default): the grid's own height.</summary>
+		public int SpecialRowSeparatorHeight { get { return this.specialRowSeparatorHeight; } set { this.specialRowSeparatorHeight = value; this.Repaint(); } }
+		private int specialRowSeparatorHeight = -1;
 		public DefaultableBoolean NoVisibleRowsMessageEnabled { get; set; }
 		public string NoVisibleRowsMessageText { get; set; }
 		public DefaultableBoolean NoRowsInDataSourceMessageEnabled { get; set; }

@@ -35,7 +35,7 @@ namespace Infragistics.Win.UltraWinGrid
 			{
 				int left = row.Key.Band.Depth * UltraGrid.BandIndent;
 				RowUIElement rowElement = new RowUIElement(this, row.Key);
-				rowElement.Rect = new System.Drawing.Rectangle(left, row.Value.Count > 0 ? row.Value[0].Value.Y : 0, System.Math.Max(0, grid.ClientSize.Width - left), grid.LineHeight);
+				rowElement.Rect = new System.Drawing.Rectangle(left, row.Value.Count > 0 ? row.Value[0].Value.Y : 0, System.Math.Max(0, grid.ClientSize.Width - left), row.Value.Count > 0 ? row.Value[0].Value.Height : grid.LineHeight);
 				foreach (System.Collections.Generic.KeyValuePair<UltraGridColumn, System.Drawing.Rectangle> cell in row.Value)
 				{
 					if (row.Key.Cells[cell.Key].Hidden)

@@ -57,6 +57,8 @@ namespace Infragistics.Win.UltraWinSchedule
 			set
 			{
 				this.recurrence = value;
+				if (value != null)
+					value.Root = this;
 				if (this.BindingListObject != null && this.CalendarInfo != null)
 					this.CalendarInfo.DataBindingsForAppointments.WriteRecurrence(this);
 			}

@@ -47,8 +47,24 @@ namespace Infragistics.Win.UltraWinSchedule
 		public int RangeMaxOccurrences { get; set; }
 		public System.DateTime RangeStartDate { get; set; }
 		public System.DateTime RangeEndDate { get; set; }
-		public System.TimeSpan OccurrenceStartTime { get; set; }
-		public System.TimeSpan OccurrenceDuration { get; set; }
+		private System.TimeSpan occurrenceStartTime, occurrenceDuration;
+
+		/// <summary>The time of day of the occurrences; set on a recurrence given to an appointment, it moves the appointment there.</summary>
+		public System.TimeSpan OccurrenceStartTime { get { return this.occurrenceStartTime; } set { this.occurrenceStartTime = value; this.MoveRoot(); } }
+
+		/// <summary>The length of the occurrences; set on a recurrence given to an appointment, it gives the appointment that length.</summary>
+		public System.TimeSpan OccurrenceDuration { get { return this.occurrenceDuration; } set { this.occurrenceDuration = value; this.MoveRoot(); } }
+
+		/// <summary>The appointment the recurrence was given to (whose times the occurrences take).</summary>
+		internal Appointment Root { get; set; }
+
+		private void MoveRoot()
+		{
+			if (this.Root == null || this.occurrenceDuration <= System.TimeSpan.Zero)
+				return;
+			this.Root.StartDateTime = this.Root.StartDateTime.Date + this.occurrenceStartTime;
+			this.Root.EndDateTime = this.Root.StartDateTime + this.occurrenceDuration;
+		}
 		public int PatternInterval { get; set; } = 1;
 		public int PatternDayOfMonth { get; set; }
 		public int PatternMonthOfYear { get; set; }
@@ -148,13 +164,13 @@ namespace Infragistics.Win.UltraWinSchedule
 		private readonly System.Collections.Generic.Dictionary<System.DateTime, Appointment> occurrences = new System.Collections.Generic.Dictionary<System.DateTime, Appointment>();
 
 		/// <summary>The occurrences of the root appointment from start to end: one appointment a date, kept (so a selected or edited one
-		/// stays itself), at the pattern's time (the root's where none is set) and for its duration, with the root's subject; an
+		/// stays itself), at the root's time and for its duration (so they follow the root's times), with the root's subject; an
 		/// occurrence removed from the series is left out.</summary>
 		internal System.Collections.Generic.List<Appointment> GetOccurrences(Appointment root, System.DateTime start, System.DateTime end)
 		{
 			System.Collections.Generic.List<Appointment> list = new System.Collections.Generic.List<Appointment>();
-			System.TimeSpan time = this.OccurrenceDuration > System.TimeSpan.Zero || this.OccurrenceStartTime > System.TimeSpan.Zero ? this.OccurrenceStartTime : root.StartDateTime.TimeOfDay;
-			System.TimeSpan duration = this.OccurrenceDuration > System.TimeSpan.Zero ? this.OccurrenceDuration : root.EndDateTime - root.StartDateTime;
+			System.TimeSpan time = root.StartDateTime.TimeOfDay;
+			System.TimeSpan duration = root.EndDateTime - root.StartDateTime;
 			foreach (System.DateTime date in this.GetOccurrenceDates(root.StartDateTime, start, end))
 			{
 				Appointment occurrence;

@@ -221,8 +221,10 @@ namespace Infragistics.Win.UltraWinSchedule
 					AppointmentRecurrence recurrence;
 					if (Value(properties, row, this.RecurrenceMember) != null && recurrences.TryGetValue(RowOf(row), out recurrence))
 					{
-						appointment.Recurrence = new AppointmentRecurrence();
-						appointment.Recurrence.InitializeFrom(recurrence, true);
+						// The copy is made before the appointment gets it, so that the appointment keeps the row's times.
+						AppointmentRecurrence copy = new AppointmentRecurrence();
+						copy.InitializeFrom(recurrence, true);
+						appointment.Recurrence = copy;
 					}
 					appointment.BindingListIndex = i;
 					appointment.BindingListObject = row;

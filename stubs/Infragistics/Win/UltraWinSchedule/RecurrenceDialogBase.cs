@@ -10,6 +10,7 @@ namespace Infragistics.Win.UltraWinSchedule
 	public abstract class RecurrenceDialogBase : Form
 	{
 		private readonly RecurrenceDialogResult acceptResult;
+		private readonly Appointment appointment;
 		private readonly DateTimePicker start = TimePicker("start"), end = TimePicker("end");
 		private readonly RadioButton daily = Radio("daily", "Daily"), weekly = Radio("weekly", "Weekly"), monthly = Radio("monthly", "Monthly"), yearly = Radio("yearly", "Yearly");
 		private readonly NumericUpDown interval = new NumericUpDown { Name = "interval", Minimum = 1, Maximum = 99, Width = 50 };
@@ -29,6 +30,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.Recurrence = recurrence;
 			this.Result = RecurrenceDialogResult.Cancel;
 			this.acceptResult = acceptResult;
+			this.appointment = appointment;
 			this.ClientSize = new Size(490, 330);
 
 			GroupBox time = Group("Appointment time", 8, 50);
@@ -87,7 +89,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>The recurrence edited (it takes the dialog's settings when the dialog is closed with the accepting button).</summary>
 		public AppointmentRecurrence Recurrence { get; private set; }
 
-		/// <summary>The recurrence's settings, those it leaves unset taken from the appointment (its date, day, time and duration).</summary>
+		/// <summary>The recurrence's settings, those it leaves unset taken from the appointment (its date, day), its time and duration the appointment's.</summary>
 		private static AppointmentRecurrence Seed(Appointment appointment, AppointmentRecurrence recurrence)
 		{
 			AppointmentRecurrence seed = new AppointmentRecurrence();
@@ -95,7 +97,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			DateTime start = appointment != null ? appointment.StartDateTime : DateTime.Now;
 			if (seed.RangeStartDate == default(DateTime))
 				seed.RangeStartDate = start.Date;
-			if (seed.OccurrenceDuration <= TimeSpan.Zero)
+			if (appointment != null || seed.OccurrenceDuration <= TimeSpan.Zero)
 			{
 				seed.OccurrenceStartTime = start.TimeOfDay;
 				seed.OccurrenceDuration = appointment != null && appointment.EndDateTime > start ? appointment.EndDateTime - start : TimeSpan.FromMinutes(30);
@@ -141,7 +143,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.month.Visible = this.yearly.Checked;
 		}
 
-		/// <summary>Puts the dialog's settings into the recurrence.</summary>
+		/// <summary>Puts the dialog's settings into the recurrence, and its time into the series' appointment (its occurrences are at its time).</summary>
 		private void Accept()
 		{
 			AppointmentRecurrence recurrence = this.Recurrence;
@@ -161,6 +163,12 @@ namespace Infragistics.Win.UltraWinSchedule
 			recurrence.OccurrenceStartTime = this.start.Value.TimeOfDay;
 			TimeSpan duration = this.end.Value.TimeOfDay - this.start.Value.TimeOfDay;
 			recurrence.OccurrenceDuration = duration > TimeSpan.Zero ? duration : duration + TimeSpan.FromDays(1);
+			Appointment series = this.appointment == null ? null : this.appointment.RecurringAppointmentRoot ?? this.appointment;
+			if (series != null)
+			{
+				series.StartDateTime = series.StartDateTime.Date + recurrence.OccurrenceStartTime;
+				series.EndDateTime = series.StartDateTime + recurrence.OccurrenceDuration;
+			}
 		}
 
 		private Button CreateButton(string text, RecurrenceDialogResult result)

@@ -457,7 +457,13 @@ namespace Infragistics.Win.UltraWinSchedule
 				show();
 				// An occurrence opened alone has no recurrence of its own.
 				recurrence.Enabled = appointment.RecurringAppointmentRoot == null;
-				recurrence.Click += (sender, args) => this.DisplayAppointmentRecurrenceDialog(appointment);
+				recurrence.Click += (sender, args) =>
+				{
+					this.DisplayAppointmentRecurrenceDialog(appointment);
+					// The recurrence dialog's time is the appointment's.
+					start.Value = appointment.StartDateTime;
+					end.Value = appointment.EndDateTime;
+				};
 				save.Click += (sender, args) =>
 				{
 					string oldSubject = appointment.Subject, oldDescription = appointment.Description;

@@ -191,11 +191,11 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.Invalidate();
 		}
 
-		/// <summary>Scrolls the slots so the one holding the time shows: at the top when scrollToTop is set, else only when it is out of view.</summary>
+		/// <summary>Scrolls the slots, where the one holding the time is out of view, so that it shows: at the top when scrollToTop is set, else at the nearer edge.</summary>
 		public void EnsureTimeSlotVisible(System.DateTime time, bool scrollToTop)
 		{
 			int index = (int)(time.TimeOfDay.TotalMinutes / (int)this.timeSlotInterval), top = this.TopSlotIndex;
-			if (index >= this.TimeSlots.Count)
+			if (index >= this.TimeSlots.Count || (index >= top && index < top + this.ShownSlots))
 				return;
 			if (scrollToTop || index < top)
 				this.ScrollToSlot(index);
@@ -288,8 +288,14 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		public DefaultableBoolean ShowClickToAddIndicator { get; set; }
 		public DefaultableBoolean CurrentTimeIndicatorVisible { get; set; }
-		/// <summary>The format of the dates in the day headers.</summary>
-		public string DayTextFormat { get; set; }
+		private string dayTextFormat;
+
+		/// <summary>The format of the dates in the day headers (a change redraws them).</summary>
+		public string DayTextFormat
+		{
+			get { return this.dayTextFormat; }
+			set { this.dayTextFormat = value; this.Invalidate(); }
+		}
 
 		public event AfterTimeSlotSelectionChangedEventHandler AfterTimeSlotSelectionChanged;
 
@@ -883,7 +889,8 @@ namespace Infragistics.Win.UltraWinSchedule
 					g.DrawRectangle(System.Drawing.Pens.LightGray, cell);
 				}
 			}
-			// The appointments over the slots: a box with the subject, the selected ones framed.
+			// The appointments over the slots (cut off at their edges): a box with the subject, the selected ones framed.
+			g.SetClip(new System.Drawing.Rectangle(DescriptorWidth, this.SlotsTop, this.SlotsRight - DescriptorWidth, this.ClientSize.Height - this.GroupScrollHeight - this.SlotsTop));
 			foreach (System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle> shown in this.AppointmentLayout())
 			{
 				System.Drawing.Rectangle box = shown.Value;
@@ -910,6 +917,7 @@ namespace Infragistics.Win.UltraWinSchedule
 							System.Windows.Forms.TextFormatFlags.WordBreak | System.Windows.Forms.TextFormatFlags.EndEllipsis);
 				}
 			}
+			g.Clip = clip;
 		}
 	}
 }

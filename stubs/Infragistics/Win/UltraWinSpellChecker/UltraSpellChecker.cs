@@ -204,47 +204,34 @@ namespace Infragistics.Win.UltraWinSpellChecker
 
 		private readonly System.Collections.Generic.Dictionary<Control, SpellCheckerSettings> settings = new System.Collections.Generic.Dictionary<Control, SpellCheckerSettings>();
 
-		/// <summary>Sets the control's settings; in AsYouType mode a checked rich text box gets its misspelt words underlined in red as its text changes, a text box a red line under each.</summary>
+		/// <summary>Sets the control's settings; in AsYouType mode a checked text box or rich text box gets a red line under each misspelt word as its text changes.</summary>
 		public void SetSpellCheckerSettings(Control control, SpellCheckerSettings settings)
 		{
 			if (!this.settings.ContainsKey(control))
 			{
 				control.TextChanged += delegate { this.Underline(control); };
 				control.SizeChanged += delegate { this.Underline(control); };
+				if (control is RichTextBox)
+					((RichTextBox)control).VScroll += delegate { this.Underline(control); };
 				// The text is laid out only after the handle is made.
 				control.HandleCreated += delegate { control.BeginInvoke((MethodInvoker)delegate { this.Underline(control); }); };
 			}
 			this.settings[control] = settings;
 			this.Underline(control);
+			// A handle made already may not have laid its text out yet (a form's Load): the marks follow once it has.
+			if (control.IsHandleCreated)
+				control.BeginInvoke((MethodInvoker)delegate { this.Underline(control); });
 		}
 
-		private bool underlining;
-
-		/// <summary>Underlines the misspelt words of a checked rich text box in red (AsYouType mode), keeping its selection.</summary>
+		/// <summary>Marks the misspelt words of a checked text box or rich text box (AsYouType mode), leaving its text, formatting and selection as they are.</summary>
 		private void Underline(Control control)
 		{
-			RichTextBox box = control as RichTextBox;
 			SpellCheckerSettings settings = this.GetSpellCheckerSettings(control);
-			if (box == null && control is TextBoxBase)
+			if (control is TextBoxBase)
 				this.MarkTextBox((TextBoxBase)control, this.Mode == SpellCheckingMode.AsYouType && settings != null && settings.SpellCheckingEnabled);
-			if (box == null || this.underlining || this.Mode != SpellCheckingMode.AsYouType || settings == null || !settings.SpellCheckingEnabled)
-				return;
-			this.underlining = true;
-			int start = box.SelectionStart, length = box.SelectionLength;
-			box.SelectAll();
-			box.SelectionFont = box.Font;
-			box.SelectionColor = box.ForeColor;
-			for (Error error = this.FindError(box.Text, 0); error != null; error = this.FindError(box.Text, error.EndIndex + 1))
-			{
-				box.Select(error.StartIndex, error.EndIndex - error.StartIndex + 1);
-				box.SelectionFont = new System.Drawing.Font(box.Font, System.Drawing.FontStyle.Underline);
-				box.SelectionColor = System.Drawing.Color.Red;
-			}
-			box.Select(start, length);
-			this.underlining = false;
 		}
 
-		/// <summary>A text box draws no text styles: a thin red panel on the box lies under each misspelt word it shows.</summary>
+		/// <summary>A text box draws no text styles, and a rich text box's styles belong to its document: a thin red panel on the box lies under each misspelt word it shows.</summary>
 		private void MarkTextBox(TextBoxBase box, bool check)
 		{
 			foreach (Control mark in System.Linq.Enumerable.ToList(System.Linq.Enumerable.Where(System.Linq.Enumerable.Cast<Control>(box.Controls), c => c.Tag == this)))
@@ -254,14 +241,25 @@ namespace Infragistics.Win.UltraWinSpellChecker
 			}
 			if (!check || !box.IsHandleCreated)
 				return;
+			// The words of a rich text box have fonts of their own: a copy of its document tells them, so its selection stays.
+			RichTextBox fonts = null;
 			for (Error error = this.FindError(box.Text, 0); error != null; error = this.FindError(box.Text, error.EndIndex + 1))
 			{
+				System.Drawing.Font font = box.Font;
+				if (box is RichTextBox)
+				{
+					fonts = fonts ?? new RichTextBox { Rtf = ((RichTextBox)box).Rtf };
+					fonts.Select(error.StartIndex, error.CheckedWord.Length);
+					font = fonts.SelectionFont ?? box.Font;
+				}
 				System.Drawing.Point start = box.GetPositionFromCharIndex(error.StartIndex);
-				int width = TextRenderer.MeasureText(error.CheckedWord, box.Font, System.Drawing.Size.Empty, TextFormatFlags.NoPadding).Width;
-				int top = start.Y + box.Font.Height;
+				int width = TextRenderer.MeasureText(error.CheckedWord, font, System.Drawing.Size.Empty, TextFormatFlags.NoPadding).Width;
+				int top = start.Y + font.Height;
 				if (start.X >= 0 && start.X < box.ClientSize.Width && top >= 0 && top + 2 <= box.ClientSize.Height)
 					box.Controls.Add(new Panel { BackColor = System.Drawing.Color.Red, Bounds = new System.Drawing.Rectangle(start.X, top, width, 2), Tag = this });
 			}
+			if (fonts != null)
+				fonts.Dispose();
 		}
 
 		/// <summary>Underlines again after the user dictionary or the ignored words changed.</summary>

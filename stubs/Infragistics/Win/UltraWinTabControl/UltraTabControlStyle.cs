@@ -7,8 +7,9 @@ namespace Infragistics.Win.UltraWinTabControl
 		Flat,
 		NotePage,
 		NotePageFlat,
-		VisualStudio2005,
 		Wizard,
+		// 357's frm52MiscFeatures sets 5 and turns its pages by the tabs the user picks.
+		VisualStudio2005,
 		FlatThickBorder3D,
 		StateButtons,
 		// 270's VB sample sets 8 where its C# twin 351 names Office2007Ribbon.

@@ -91,8 +91,18 @@ namespace Infragistics.Win.UltraWinTree
 			if (sort != SortType.Ascending && sort != SortType.Descending)
 				return null;
 			bool descending = sort == SortType.Descending;
-			System.Comparison<UltraTreeNode> compare = (x, y) => comparer != null ? comparer.Compare(x, y) : string.Compare(x.Text, y.Text, System.StringComparison.CurrentCulture);
+			// Bound nodes compare their text column's values (dates as dates, numbers as numbers; a value list's items by their
+			// texts), other nodes their texts.
+			System.Comparison<UltraTreeNode> compare = (x, y) => comparer != null ? comparer.Compare(x, y)
+				: x.TextColumn != null && y.TextColumn != null ? System.Collections.Comparer.Default.Compare(TextValue(x), TextValue(y))
+				: string.Compare(x.Text, y.Text, System.StringComparison.CurrentCulture);
 			return (x, y) => descending ? compare(y, x) : compare(x, y);
+		}
+
+		private static object TextValue(UltraTreeNode node)
+		{
+			object value = node.GetCellValue(node.TextColumn);
+			return node.TextColumn.ValueList != null ? node.Text : value == System.DBNull.Value ? null : value;
 		}
 
 		/// <summary>Orders these nodes and their descendants by the Sort and SortComparer resolved for each level (a stable sort; Default and None keep the order).</summary>

@@ -406,6 +406,7 @@ namespace Infragistics.Win.UltraWinTree
 				UltraTreeNode node = new UltraTreeNode();
 				node.ListObject = item;
 				node.BandName = bandName;
+				node.TextColumn = textColumn;
 				foreach (System.ComponentModel.PropertyDescriptor field in fields)
 				{
 					UltraTreeNodeColumn column = columnSet.Columns[field.Name];
@@ -413,7 +414,7 @@ namespace Infragistics.Win.UltraWinTree
 						node.SetCellValue(column, field.GetValue(item));
 				}
 				// The text is the text column's cell as shown (formatted, a value list's text for its value); a sorted level
-				// takes the node at its place by it.
+				// takes the node at its place by the cell's value.
 				node.Text = textField != null ? GetCellText(node, textColumn) : item == null ? string.Empty : item.ToString();
 				nodes.Add(node);
 				if (this.InitializeDataNode != null)

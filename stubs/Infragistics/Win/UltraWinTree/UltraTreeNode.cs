@@ -12,6 +12,8 @@ namespace Infragistics.Win.UltraWinTree
 		public bool IsBandNode { get; internal set; }
 		public object DataKey { get; set; }
 		public object ListObject { get; internal set; }
+		/// <summary>The column whose cell gives a bound node its text; a sorted level orders bound nodes by its value.</summary>
+		internal UltraTreeNodeColumn TextColumn { get; set; }
 		private TreeNodesCollection nodes;
 		private Override nodeOverride;
 		private CheckState checkedState = CheckState.Unchecked;
