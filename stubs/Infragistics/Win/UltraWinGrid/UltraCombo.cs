@@ -82,6 +82,14 @@ namespace Infragistics.Win.UltraWinGrid
 			return target != null && target.FindForm() == owner.FindForm() && target != owner && !owner.Contains(target) && target != list && !list.Contains(target);
 		}
 
+		/// <summary>The shown row (in the rows' order: sorted, filtered) below or above the current one, the first where the current isn't shown (null where none is).</summary>
+		internal static UltraGridRow StepRow(RowsCollection rows, UltraGridRow current, bool down)
+		{
+			System.Collections.Generic.List<UltraGridRow> shown = System.Linq.Enumerable.ToList(System.Linq.Enumerable.Where(rows, r => !r.HiddenResolved));
+			int index = shown.IndexOf(current);
+			return shown.Count == 0 ? null : shown[index < 0 ? 0 : Math.Max(0, Math.Min(shown.Count - 1, index + (down ? 1 : -1)))];
+		}
+
 		public event InitializeLayoutEventHandler InitializeLayout;
 		public event Infragistics.Win.PropertyChangedEventHandler PropertyChanged;
 		public event Infragistics.Win.EditorCheckedListSettings.CheckStateChangedHandler CheckStateChanged;
@@ -444,10 +452,9 @@ namespace Infragistics.Win.UltraWinGrid
 			// Up and Down select the row above or below (in the list's order), the list open or closed (not in a list of check boxes).
 			if ((e.KeyCode == System.Windows.Forms.Keys.Up || e.KeyCode == System.Windows.Forms.Keys.Down) && string.IsNullOrEmpty(this.CheckedListSettings.CheckStateMember))
 			{
-				System.Collections.Generic.List<UltraGridRow> shown = System.Linq.Enumerable.ToList(System.Linq.Enumerable.Where(this.Rows, r => !r.HiddenResolved));
-				int index = shown.IndexOf(this.selectedRow);
-				if (shown.Count > 0)
-					this.SelectRow(shown[index < 0 ? 0 : Math.Max(0, Math.Min(shown.Count - 1, index + (e.KeyCode == System.Windows.Forms.Keys.Down ? 1 : -1)))]);
+				UltraGridRow row = StepRow(this.Rows, this.selectedRow, e.KeyCode == System.Windows.Forms.Keys.Down);
+				if (row != null)
+					this.SelectRow(row);
 				e.Handled = true;
 				return;
 			}

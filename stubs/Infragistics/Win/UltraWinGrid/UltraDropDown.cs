@@ -295,12 +295,9 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 				else if (this.ListShown && (e.KeyCode == System.Windows.Forms.Keys.Up || e.KeyCode == System.Windows.Forms.Keys.Down))
 				{
-					// The shown rows in the list's order (sorted, filtered).
-					System.Collections.Generic.List<UltraGridRow> shown = System.Linq.Enumerable.ToList(System.Linq.Enumerable.Where(this.list.Rows, r => !r.HiddenResolved));
-					int index = shown.IndexOf(this.RowAt(this.SelectedIndex));
-					if (shown.Count > 0)
+					UltraGridRow row = UltraCombo.StepRow(this.list.Rows, this.RowAt(this.SelectedIndex), e.KeyCode == System.Windows.Forms.Keys.Down);
+					if (row != null)
 					{
-						UltraGridRow row = shown[index < 0 ? 0 : Math.Max(0, Math.Min(shown.Count - 1, index + (e.KeyCode == System.Windows.Forms.Keys.Down ? 1 : -1)))];
 						this.SelectedIndex = row.ListIndex;
 						this.list.ActiveRow = row;
 					}
