@@ -129,6 +129,8 @@ namespace DataBindingCS.Tests
             typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(owners, new object[] { new MouseEventArgs(MouseButtons.Left, 1, cell.X + 5, cell.Y + 5, 0) });
             owners.Controls.OfType<TextBox>().Single().Text = "Neu";
             owners.PerformAction(UltraGridAction.ExitEditMode);
+            // The new row is committed when it is left.
+            owners.ActiveRow.Update();
             Assert.Equal(count + 1, table.Rows.Count);
             Assert.Equal("Neu", table.Rows[count]["Name"]);
         }
@@ -146,6 +148,7 @@ namespace DataBindingCS.Tests
             this.Appointments.PerformAction(UltraGridAction.EnterEditMode);
             this.Appointments.Controls.OfType<TextBox>().Single().Text = "Meeting";
             this.Appointments.PerformAction(UltraGridAction.ExitEditMode);
+            this.Appointments.ActiveRow.Update();
 
             Assert.Equal(201, table.Rows.Count);
             Assert.Equal("Meeting", table.Rows[200]["Subject"]);

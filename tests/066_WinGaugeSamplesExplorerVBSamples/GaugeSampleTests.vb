@@ -27,10 +27,10 @@ Public Class GaugeSampleTests
     End Function
 
     ' The preset galleries find their presets beside the entry exe (Assembly.GetEntryAssembly), which a test
-    ' runner's domain has not got; so the start (the radial preset gallery) is run as the program itself and must
-    ' still be running, its presets listed and the first one loaded, after a few seconds.
+    ' runner's domain has not got; so the start (the launcher of the samples) is run as the program itself and must
+    ' still be running, its presets beside it, after a few seconds.
     <Fact>
-    Public Sub Start_OpensTheRadialPresetGallery_WithItsPresets()
+    Public Sub Start_OpensTheLauncher_WithThePresets()
         ' The built sample in Samples/bin (its presets are copied beside its folder), not the test's copy.
         Dim testFolder = Path.GetDirectoryName(GetType(GaugeSampleTests).Assembly.Location)
         Dim exe = Path.GetFullPath(Path.Combine(testFolder, "..", "..", "..", "Samples", "bin", "066_WinGaugeSamplesExplorerVBSamples", "WinGaugeSamplesExplorerVBSamples.exe"))

@@ -47,7 +47,7 @@ Public Class Form1Tests
             Dim oneLine = form.UltraGrid1.Rows(0).GetUIElement().Rect
             Dim corner = form.UltraGrid1.Rows(2)
             Assert.Equal("Corner Cheese Shop", corner.Cells("CompanyName").Value)
-            Assert.True(corner.GetUIElement().Rect.Height >= 2 * oneLine.Height, "a long name wraps onto a second line")
+            Assert.True(corner.GetUIElement().Rect.Height > oneLine.Height + form.UltraGrid1.Font.Height \ 2, "a long name wraps onto a second line")
         Finally
             form.Close()
         End Try

@@ -64,9 +64,9 @@ namespace InfragisticsSamples197.Tests
             Run((form, sheet) =>
             {
                 object[] names = Column(sheet, 1);
-                // Upper case letters sort before lower case ones, so "daniel okafor" comes last.
+                // A case-sensitive sort is still alphabetical: "daniel okafor" stays among the d's.
                 Assert.Equal("Anna Kowalski", names[0]);
-                Assert.Equal("daniel okafor", names[7]);
+                Assert.Equal("Sofia Reyes", names[7]);
                 Assert.Equal("Name", sheet.Rows[2].Cells[1].Value);
             });
         }

@@ -5,11 +5,11 @@ Imports Xunit
 
 Public Class Form1Tests
 
-    ' Presses the left button on the grid's line (0 = the column headers) at x, as a click does.
+    ' Presses the left button on the grid's line (0 = the column headers, under the caption line of the grid's Text) at x, as a click does.
     Private Shared Sub ClickLine(grid As UltraGrid, line As Integer, Optional x As Integer = 200)
         Dim lineHeight = CInt(GetType(UltraGrid).GetProperty("LineHeight", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(grid))
         Dim onMouseDown = GetType(UltraGrid).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic)
-        onMouseDown.Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, x, line * lineHeight + lineHeight \ 2, 0)})
+        onMouseDown.Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, x, (line + 1) * lineHeight + lineHeight \ 2, 0)})
     End Sub
 
     <Fact>

@@ -84,6 +84,8 @@ Public Class Form1Tests
 
             editor.Text = "Lunch"
             grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
+            ' The new row is committed when it is left.
+            grid.ActiveRow.Update()
 
             Assert.Equal(201, grid.Rows.Count)
             Assert.Equal("Lunch", grid.ActiveRow.Cells("Subject").Value)

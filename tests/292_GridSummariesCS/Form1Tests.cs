@@ -87,7 +87,7 @@ namespace GridSummaries_CS.Tests
                 Assert.Equal("Maximum = 101.76", values["max"].SummaryText);
                 Assert.Equal("Count = 10", values["count"].SummaryText);
                 Assert.Equal("4619", values["range"].SummaryText);
-                Assert.Equal("#DIV!", values["noNumbers"].SummaryText);
+                Assert.Equal("#DIV/0!", values["noNumbers"].SummaryText);
 
                 // Hidden rows are left out; several summaries under one column stand on successive levels.
                 grid.Rows[7].Hidden = true;

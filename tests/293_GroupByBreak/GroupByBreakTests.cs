@@ -1,6 +1,7 @@
 using System;
 using System.Drawing;
 using System.Linq;
+using System.Reflection;
 using System.Windows.Forms;
 using Infragistics.Win.Misc;
 using Infragistics.Win.UltraWinEditors;
@@ -80,9 +81,9 @@ namespace GroupByBreakTests
             Assert.Equal(new[] { "CountryName", "Continent" }, this.Band.SortedColumns.Select(c => c.Key).ToArray());
             UltraGridRow inner = grid.Rows[0].GetChild(ChildRow.First);
             Assert.True(inner.IsGroupByRow);
-            Assert.Equal("Continent : South America (1 item)", inner.Description);
+            Assert.Equal("Continent : Oceania (1 item)", inner.Description);
             inner.Expanded = true;
-            Assert.Equal("Argentina", inner.GetChild(ChildRow.First).Cells["CountryName"].Text);
+            Assert.Equal("Australia", inner.GetChild(ChildRow.First).Cells["CountryName"].Text);
             // The box's buttons: CountryName, then Continent.
             int x = 6 + System.Windows.Forms.TextRenderer.MeasureText("CountryName", grid.Font).Width + 22 + 10;
             Drag(grid, new System.Drawing.Rectangle(x, BoxMiddle(grid) - 1, 2, 2), new System.Drawing.Point(300, grid.Height - 5));
@@ -186,6 +187,19 @@ namespace GroupByBreakTests
                     viewer.Close();
                 Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree(key, false);
             }
+        }
+
+        // Grouped by the countries' first character, a click on the Continent header orders the rows inside each group by continent.
+        [Fact]
+        public void ContinentHeaderClick_SortsTheRowsInsideEachFirstCharacterGroup()
+        {
+            UltraGrid grid = (UltraGrid)this.form.Controls.Find("ultraGrid1", true).Single();
+            Rectangle header = grid.DisplayLayout.Bands[0].Columns["Continent"].Header.GetUIElement().Rect;
+            foreach (string name in new[] { "OnMouseDown", "OnMouseUp" })
+                typeof(Control).GetMethod(name, BindingFlags.Instance | BindingFlags.NonPublic).Invoke(grid, new object[] { new MouseEventArgs(MouseButtons.Left, 1, header.X + 5, header.Y + 5, 0) });
+            Assert.Equal(new[] { "CountryName", "Continent" }, grid.DisplayLayout.Bands[0].SortedColumns.Select(c => c.Key));
+            Assert.Equal("CountryName : C (2 items)", grid.Rows[2].Description);
+            Assert.Equal(new[] { "China", "Canada" }, grid.Rows[2].ChildBands[0].Rows.Select(r => r.Cells["CountryName"].Text));
         }
     }
 }

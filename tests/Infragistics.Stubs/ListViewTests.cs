@@ -160,6 +160,8 @@ namespace Infragistics.Stubs.Tests
 		{
 			UltraListView listView = IconsView(0);
 			listView.ViewSettingsIcons.Alignment = ItemAlignment.TopToBottom;
+			listView.ShowGroups = false;
+			listView.Groups.Add("group", "Group");
 
 			Assert.Equal(ItemAlignment.TopToBottom, listView.ItemSettingsResolved.Alignment);
 			listView.ShowGroups = true;

@@ -24,8 +24,16 @@ namespace Infragistics.Win.CalcEngine
 		public string Message { get; private set; }
 		public object ErrorValue { get; private set; }
 
+		/// <summary>The error as formulas write it: #DIV/0!, #N/A, #REF!, #NAME?, else #CODE!.</summary>
 		public override string ToString()
 		{
+			switch (Code)
+			{
+				case UltraCalcErrorCode.Div: return "#DIV/0!";
+				case UltraCalcErrorCode.NA: return "#N/A";
+				case UltraCalcErrorCode.Reference: return "#REF!";
+				case UltraCalcErrorCode.Name: return "#NAME?";
+			}
 			return "#" + Code.ToString().ToUpperInvariant() + "!";
 		}
 	}

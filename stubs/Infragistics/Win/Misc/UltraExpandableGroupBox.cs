@@ -165,6 +165,8 @@ namespace Infragistics.Win.Misc
 		{
 			if (this.initializing)
 				return;
+			// A header at the right keeps its place: the box collapses toward it and grows back away from it.
+			int right = this.Right;
 			if (!this.expanded)
 			{
 				if (!this.shrunk)
@@ -179,6 +181,8 @@ namespace Infragistics.Win.Misc
 				this.Size = new Size(this.HeaderAtRight && this.ExpandedSize.Width > 0 ? this.ExpandedSize.Width : before.Width,
 					this.ExpandedSize.Height > 0 ? this.ExpandedSize.Height : Math.Max(before.Height, this.HeaderHeight));
 			}
+			if (this.HeaderAtRight && this.Dock == DockStyle.None)
+				this.Left = right - this.Width;
 			// A collapsed box's controls can be neither seen nor focused.
 			if (this.Panel != null)
 				this.Panel.Visible = this.expanded;

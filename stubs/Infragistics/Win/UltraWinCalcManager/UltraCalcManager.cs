@@ -158,9 +158,15 @@ namespace Infragistics.Win.UltraWinCalcManager
 					bool resolved;
 					string expression = ResolveReferences(column.Formula, out resolved);
 					expression = ResolveColumnReferences(expression, band, list, i, ref resolved);
-					object result = resolved ? Evaluate(Prepare(expression)) : null;
+					object result = resolved ? EvaluateWithError(Prepare(expression)) : null;
 					if (result is double && SetCellValue(list[i].Cells[column], (double)result))
 						changed = true;
+					// An error value (#DIV/0!, a formula that can't be read) is the cell's value where its column holds no typed field.
+					else if (result is Infragistics.Win.CalcEngine.UltraCalcErrorValue && list[i].Cells[column].Column.Property == null && !Equals(Convert.ToString(list[i].Cells[column].Value), result.ToString()))
+					{
+						list[i].Cells[column].Value = result;
+						changed = true;
+					}
 				}
 			}
 			foreach (Infragistics.Win.UltraWinGrid.UltraGridRow row in list)
@@ -222,6 +228,9 @@ namespace Infragistics.Win.UltraWinCalcManager
 				// An empty cell counts as 0, as a blank cell does in arithmetic.
 				if (value == null || value is DBNull)
 					return "0";
+				// A cell holding an error gives the formula that error.
+				if (value is Infragistics.Win.CalcEngine.UltraCalcErrorValue)
+					return value.ToString();
 				if (!TryGetCellNumber(value, out number))
 				{
 					all = false;
@@ -242,6 +251,8 @@ namespace Infragistics.Win.UltraWinCalcManager
 				double number;
 				if (TryGetCellNumber(row.Cells[column].Value, out number))
 					numbers.Add(number.ToString("R", System.Globalization.CultureInfo.InvariantCulture));
+				else if (row.Cells[column].Value is Infragistics.Win.CalcEngine.UltraCalcErrorValue)
+					numbers.Add(row.Cells[column].Value.ToString());
 			}
 			return numbers.Count == 0 ? "{\"\"}" : string.Join(",", numbers);
 		}

@@ -295,7 +295,12 @@ namespace Infragistics.Win.UltraWinDock
 				pane.Control.Dock = DockStyle.Fill;
 			}
 			foreach (WindowDockingArea area in this.areaControls.Values)
+			{
 				area.Owner = this;
+				// An area filling the host's rest is docked after those on its edges, so that an edge area shown later takes its room from it.
+				if (area.Dock == DockStyle.Fill)
+					area.BringToFront();
+			}
 		}
 
 		/// <summary>A dock area added after initialization: a docking area control on its side of the host and a window for each control pane, which takes the pane's control; InitializePane for each, then the layout.</summary>
@@ -396,6 +401,16 @@ namespace Infragistics.Win.UltraWinDock
 						autoHide.Controls.Add(window);
 					window.Visible = false;
 				}
+				// The tab areas are sized first, so that the dock areas are laid out in the room they leave.
+				foreach (UnpinnedTabArea tabArea in this.HostControls<UnpinnedTabArea>().Where(t => t.Owner == this))
+				{
+					int size = this.GetUnpinnedPanes(tabArea).Count > 0 ? UnpinnedTabArea.Thickness : 0;
+					if (tabArea.Dock == DockStyle.Left || tabArea.Dock == DockStyle.Right)
+						tabArea.Width = size;
+					else
+						tabArea.Height = size;
+					tabArea.Invalidate();
+				}
 				foreach (KeyValuePair<DockAreaPane, WindowDockingArea> entry in this.areaControls)
 				{
 					WindowDockingArea control = entry.Value;
@@ -405,15 +420,6 @@ namespace Infragistics.Win.UltraWinDock
 					if (shown)
 						this.LayoutPane(control, entry.Key, control.ClientRectangle);
 					control.Invalidate();
-				}
-				foreach (UnpinnedTabArea tabArea in this.HostControls<UnpinnedTabArea>().Where(t => t.Owner == this))
-				{
-					int size = this.GetUnpinnedPanes(tabArea).Count > 0 ? UnpinnedTabArea.Thickness : 0;
-					if (tabArea.Dock == DockStyle.Left || tabArea.Dock == DockStyle.Right)
-						tabArea.Width = size;
-					else
-						tabArea.Height = size;
-					tabArea.Invalidate();
 				}
 				if (this.flyoutPane != null && (this.flyoutPane.Pinned || this.flyoutPane.Closed || this.flyoutPane.IsFloating))
 					this.flyoutPane = null;

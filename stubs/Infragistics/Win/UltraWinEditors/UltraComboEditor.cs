@@ -414,7 +414,7 @@ namespace Infragistics.Win.UltraWinEditors
 			return -1;
 		}
 
-		/// <summary>The list's elements become the items (data value the element, or its ValueMember field; display text its text, or its DisplayMember field).</summary>
+		/// <summary>The list's elements become the items (data value the element, or its ValueMember field; display text its DisplayMember field, or its first field, or its text).</summary>
 		public new object DataSource
 		{
 			get { return this.dataSource; }
@@ -425,10 +425,17 @@ namespace Infragistics.Win.UltraWinEditors
 				// A list source (such as an UltraDataSource) gives its list; a typed list names its items' fields.
 				IEnumerable list = value is IListSource ? ((IListSource)value).GetList() : value as IEnumerable;
 				PropertyDescriptorCollection fields = list is ITypedList ? ((ITypedList)list).GetItemProperties(null) : null;
+				// Without a display member, elements whose text would be their type's name show their first field (as the combo's rows do).
+				string display = this.DisplayMember;
+				if (string.IsNullOrEmpty(display) && list != null && System.Windows.Forms.ListBindingHelper.GetListItemType(list).GetMethod("ToString", Type.EmptyTypes)?.DeclaringType == typeof(object))
+				{
+					PropertyDescriptorCollection all = System.Windows.Forms.ListBindingHelper.GetListItemProperties(list);
+					display = all.Count > 0 ? all[0].Name : null;
+				}
 				if (list != null)
 					foreach (object element in list)
 					{
-						object text = Member(element, this.DisplayMember, fields);
+						object text = Member(element, display, fields);
 						this.items.Add(Member(element, this.ValueMember, fields), text == null ? string.Empty : text.ToString());
 					}
 				this.Select(-1);

@@ -192,7 +192,7 @@ namespace Infragistics.Win.UltraWinEditors
 			this.Value = date;
 		}
 
-		/// <summary>The Up and Down keys spin the date like the spin buttons.</summary>
+		/// <summary>The Up and Down keys spin the date like the spin buttons; Enter first takes the date part being typed.</summary>
 		protected override void OnKeyDown(KeyEventArgs e)
 		{
 			if (e.KeyCode == Keys.Up || e.KeyCode == Keys.Down)
@@ -201,7 +201,43 @@ namespace Infragistics.Win.UltraWinEditors
 				e.Handled = true;
 				return;
 			}
+			if (e.KeyCode == Keys.Enter)
+				this.CallPicker("EndDateEdit", true);
 			base.OnKeyDown(e);
+		}
+
+		/// <summary>
+		/// Typing goes through the date parts as through a mask: Mono's picker types only into a selected part, so the first part is
+		/// selected where none is, and a part typed full or ended by a separator hands on to the next. DropDownList takes no typing.
+		/// </summary>
+		protected override void OnKeyPress(KeyPressEventArgs e)
+		{
+			if (this.DropDownStyle == Infragistics.Win.DropDownStyle.DropDownList)
+			{
+				e.Handled = true;
+				return;
+			}
+			System.Reflection.FieldInfo editing = typeof(DateTimePicker).GetField("editing_part_index", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
+			if (editing == null || char.IsControl(e.KeyChar))
+			{
+				base.OnKeyPress(e);
+				return;
+			}
+			bool wasEditing = (int)editing.GetValue(this) >= 0;
+			if ((int)this.CallPicker("GetSelectedPartIndex") < 0)
+				this.CallPicker("SelectNextPart");
+			else if (wasEditing && !char.IsDigit(e.KeyChar))
+				this.CallPicker("EndDateEdit", true);
+			base.OnKeyPress(e);
+			if ((int)editing.GetValue(this) < 0 && (wasEditing || char.IsDigit(e.KeyChar)))
+				this.CallPicker("SelectNextPart");
+		}
+
+		/// <summary>Calls the Mono picker's own method of that name (null where it has none).</summary>
+		private object CallPicker(string name, params object[] args)
+		{
+			System.Reflection.MethodInfo method = typeof(DateTimePicker).GetMethod(name, System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
+			return method == null ? null : method.Invoke(this, args);
 		}
 
 		public bool SpinWrap { get; set; }

@@ -43,11 +43,17 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
-		/// <summary>How the filters of different columns combine.</summary>
+		/// <summary>How the filters of different columns combine (a change shows at once).</summary>
 		public FilterLogicalOperator LogicalOperator
 		{
 			get { return this.logicalOperator; }
-			set { this.logicalOperator = value; UltraGridRow.FilterInputVersion++; }
+			set
+			{
+				this.logicalOperator = value;
+				UltraGridRow.FilterInputVersion++;
+				if (this.band.Layout != null && this.band.Layout.Grid != null)
+					this.band.Layout.Grid.Invalidate();
+			}
 		}
 
 		private FilterLogicalOperator logicalOperator;

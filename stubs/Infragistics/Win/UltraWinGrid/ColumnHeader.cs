@@ -48,8 +48,19 @@ namespace Infragistics.Win.UltraWinGrid
 				return grid != null && grid.Selected.Columns.Contains(this);
 			}
 		}
-		public bool Fixed { get; set; }
-		public DefaultableBoolean FixOnRight { get; set; }
+		/// <summary>Whether the column stays in view at the band's left (or right) edge; a change shows at once.</summary>
+		public bool Fixed { get { return this.@fixed; } set { this.@fixed = value; this.Repaint(); } }
+		private bool @fixed;
+		public DefaultableBoolean FixOnRight { get { return this.fixOnRight; } set { this.fixOnRight = value; this.Repaint(); } }
+		private DefaultableBoolean fixOnRight;
+
+		/// <summary>The band's grid redraws with a changed setting.</summary>
+		private void Repaint()
+		{
+			UltraGridBand band = this.Band;
+			if (band != null && band.Layout != null && band.Layout.Grid != null)
+				band.Layout.Grid.Invalidate();
+		}
 		public TextOrientationInfo TextOrientation { get; set; }
 
 		/// <summary>The column this header heads.</summary>

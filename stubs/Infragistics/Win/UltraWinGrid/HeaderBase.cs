@@ -56,9 +56,17 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return null; }
 		}
 
+		/// <summary>A column or band header's own TextOrientation, else (column and group headers) the band's, then the layout's override's; else Horizontal.</summary>
 		public TextOrientationInfo TextOrientationResolved
 		{
-			get { return TextOrientationInfo.Horizontal; }
+			get
+			{
+				TextOrientationInfo own = this is ColumnHeader ? ((ColumnHeader)this).TextOrientation : this is BandHeader ? ((BandHeader)this).TextOrientation : null;
+				System.Func<UltraGridOverride, TextOrientationInfo> pick = o => this is ColumnHeader ? o.ColumnHeaderTextOrientation : this is GroupHeader ? o.GroupHeaderTextOrientation : null;
+				if (own == null && this.Band != null)
+					own = pick(this.Band.Override) ?? (this.Band.Layout != null ? pick(this.Band.Layout.Override) : null);
+				return own ?? TextOrientationInfo.Horizontal;
+			}
 		}
 
 		/// <summary>Takes the header's appearance, then the band's and the layout's header appearance, then control-coloured defaults.</summary>

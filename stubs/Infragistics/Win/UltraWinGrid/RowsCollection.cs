@@ -192,10 +192,12 @@ namespace Infragistics.Win.UltraWinGrid
 				foreach (object item in list)
 					items.Add(item);
 				IOrderedEnumerable<object> ordered = null;
+				List<UltraGridColumn> groupBy = UltraGridGroupByRow.GroupByColumns(this);
 				foreach (UltraGridColumn column in band.SortedColumns)
 				{
 					UltraGridColumn sortColumn = column;
-					System.Func<object, object> value = item => this.FindRow(item).Cells[sortColumn].Value;
+					GroupByMode mode = groupBy.Contains(column) ? column.GroupByMode : GroupByMode.Value;
+					System.Func<object, object> value = item => UltraGridGroupByRow.SortValue(mode, this.FindRow(item).Cells[sortColumn]);
 					IComparer<object> comparer = Comparer<object>.Create(CompareValues);
 					bool descending = column.SortIndicator == SortIndicator.Descending;
 					ordered = ordered == null

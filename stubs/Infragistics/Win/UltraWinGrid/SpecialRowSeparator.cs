@@ -7,14 +7,14 @@ namespace Infragistics.Win.UltraWinGrid
 	public enum SpecialRowSeparator
 	{
 		None=0,
-		Headers=1,
-		FilterRow=2,
-		TemplateAddRow=4,
-		FixedAddRow=8,
-		FixedRows=16,
-		SummaryRow=32,
-		EmptyRows=64,
-		All=127,
-		Default=128
+		Default=1,
+		Headers=2,
+		FilterRow=4,
+		TemplateAddRow=8,
+		FixedAddRow=16,
+		FixedRows=32,
+		SummaryRow=64,
+		EmptyRows=128,
+		All=int.MaxValue - 1
 	}
 }

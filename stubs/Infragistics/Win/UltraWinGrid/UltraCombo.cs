@@ -66,7 +66,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (list.Parent != form)
 				form.Controls.Add(list);
 			list.Font = under.Font;
-			int more = Math.Max(0, list.Rows.Count - (maxItems > 0 ? maxItems : 8));
+			int more = Math.Max(0, System.Linq.Enumerable.Count(list.Rows, r => !r.HiddenResolved) - (maxItems > 0 ? maxItems : 8));
 			System.Drawing.Point at = form.PointToClient(under.PointToScreen(new System.Drawing.Point(0, under.Height)));
 			list.Bounds = new System.Drawing.Rectangle(at.X, at.Y, Math.Max(under.Width, width), list.ContentHeight - more * list.LineHeight + 2);
 			list.ActiveRow = active;

@@ -199,7 +199,7 @@ namespace Infragistics.Win.UltraWinGrid
 			grid.InitializeRow += (sender, e) =>
 			{
 				foreach (UltraGridColumn column in columns)
-					if (column.Property == null && this.rows != null && e.Row.ListIndex >= 0 && e.Row.ListIndex < this.rows.Count)
+					if (column.Property == null && e.Row.Band.Index == 0 && this.rows != null && e.Row.ListIndex >= 0 && e.Row.ListIndex < this.rows.Count)
 						e.Row.Cells[column.Key].Value = this.rows[e.Row.ListIndex].Cells[column].Value;
 			};
 			grid.DataSource = this.list;

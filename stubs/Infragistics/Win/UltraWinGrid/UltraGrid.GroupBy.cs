@@ -187,7 +187,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (!this.ShowsGroupByBox)
 				return Rectangle.Empty;
 			int lines = this.displayLayout.GroupByBox.Style == GroupByBoxStyle.Compact ? 1 : 2;
-			return new Rectangle(0, this.LineTop(0), this.ClientSize.Width, lines * this.LineHeight);
+			return new Rectangle(0, this.LineTop(this.ShowsCaption ? 1 : 0), this.ClientSize.Width, lines * this.LineHeight);
 		}
 
 		/// <summary>The group-by columns of the bands in order, with their buttons' bounds in the box.</summary>
@@ -293,6 +293,15 @@ namespace Infragistics.Win.UltraWinGrid
 			return false;
 		}
 
+		/// <summary>Whether the user may move the band's columns: its, else the layout's AllowRowLayoutColMoving in a row layout, else AllowColMoving.</summary>
+		private bool AllowsColMoving(UltraGridBand band)
+		{
+			UltraGridOverride own = band.Override, layout = this.displayLayout.Override;
+			if (band.UseRowLayout)
+				return (own.AllowRowLayoutColMoving != Infragistics.Win.Layout.GridBagLayoutAllowMoving.None ? own.AllowRowLayoutColMoving : layout.AllowRowLayoutColMoving) != Infragistics.Win.Layout.GridBagLayoutAllowMoving.None;
+			return (own.AllowColMoving != AllowColMoving.Default ? own.AllowColMoving : layout.AllowColMoving) != AllowColMoving.NotAllowed;
+		}
+
 		private void OnGroupByMouseMove(object sender, MouseEventArgs e)
 		{
 			if (this.groupByPressColumn != null && e.Button == MouseButtons.Left)
@@ -339,6 +348,13 @@ namespace Infragistics.Win.UltraWinGrid
 				this.OnHeaderMouseDown(this.groupByPressPoint);
 			else if (!this.groupByPressInBox && overBox && !column.IsGroupByColumn)
 				this.ChangeGroupBy(column, () => column.Band.SortedColumns.Add(column, column.SortIndicator == SortIndicator.Descending, true));
+			else if (!this.groupByPressInBox && !overBox && this.AllowsColMoving(column.Band))
+			{
+				// A header dropped on another header of its band moves before it (on its left half) or after it.
+				KeyValuePair<HeaderBase, Rectangle> target = this.GetHeaderBounds().FirstOrDefault(b => b.Value.Contains(e.Location) && b.Key is ColumnHeader && b.Key.Band == column.Band && b.Key != column.Header);
+				if (target.Key != null)
+					column.Header.VisiblePosition = ((ColumnHeader)target.Key).VisiblePosition + (e.X >= target.Value.X + target.Value.Width / 2 ? 1 : 0);
+			}
 			else if (this.groupByPressInBox && dragged && !overBox)
 				this.ChangeGroupBy(column, () => column.Band.SortedColumns.Remove(column));
 			else if (this.groupByPressInBox && !dragged)

@@ -94,24 +94,25 @@ namespace Infragistics.Win.UltraWinGrid
 			return conditions == null || cell.Row.ListObject == null ? null : conditions.GetAppearance(cell.Value);
 		}
 
-		/// <summary>The layout appearance's background picture behind the rows (stretched over the grid, else tiled).</summary>
+		/// <summary>The layout appearance's background picture behind the rows (stretched over the grid, else tiled), its current frame through a 32-bit copy (libgdiplus draws no indexed GIF frame).</summary>
 		private void DrawImageBackground(Graphics graphics)
 		{
-			Image image = this.displayLayout.Appearance.ImageBackground;
-			if (image == null)
+			if (this.displayLayout.Appearance.ImageBackground == null)
 				return;
-			if (this.displayLayout.Appearance.ImageBackgroundStyle == ImageBackgroundStyle.Stretched)
-				graphics.DrawImage(image, this.ClientRectangle);
-			else
-				using (TextureBrush brush = new TextureBrush(image))
-					graphics.FillRectangle(brush, this.ClientRectangle);
+			using (Bitmap image = new Bitmap(this.displayLayout.Appearance.ImageBackground))
+				if (this.displayLayout.Appearance.ImageBackgroundStyle == ImageBackgroundStyle.Stretched)
+					graphics.DrawImage(image, this.ClientRectangle);
+				else
+					using (TextureBrush brush = new TextureBrush(image))
+						graphics.FillRectangle(brush, this.ClientRectangle);
 		}
 
-		/// <summary>The width of the band's row selectors: shown unless the band's, else the layout's RowSelectors is False; twice as wide where they hold the fixed row button.</summary>
+		/// <summary>The width of the band's row selectors: shown unless the band's, else the layout's RowSelectors is False; the band's, else the layout's RowSelectorWidth where set, else twice as wide where they hold the fixed row button.</summary>
 		private int RowSelectorWidth(UltraGridBand band)
 		{
 			DefaultableBoolean show = band.Override.RowSelectors != DefaultableBoolean.Default ? band.Override.RowSelectors : this.displayLayout.Override.RowSelectors;
-			return show != DefaultableBoolean.False ? Infragistics.Win.Touch.UltraTouchProvider.Scale(this, BandIndent * (this.ShowsFixedRowButton(band) ? 2 : 1)) : 0;
+			int width = band.Override.RowSelectorWidth > 0 ? band.Override.RowSelectorWidth : this.displayLayout.Override.RowSelectorWidth;
+			return show == DefaultableBoolean.False ? 0 : width > 0 ? width : Infragistics.Win.Touch.UltraTouchProvider.Scale(this, BandIndent * (this.ShowsFixedRowButton(band) ? 2 : 1));
 		}
 
 		/// <summary>A row's selector left of its cells, in its selector appearance's back colour (a fixed row's in the fixed row selector appearance's), marked where the row is active, with the fixed row button where the band shows it.</summary>
@@ -125,17 +126,45 @@ namespace Infragistics.Win.UltraWinGrid
 			bool inError = this.RowDataError(row) != null;
 			Color errorBack = inError ? this.DataErrorAppearanceColor(row.Band, o => o.DataErrorRowSelectorAppearance, true) : Color.Empty;
 			Color fixedBack = this.IsFixed(row) ? this.displayLayout.Override.FixedRowSelectorAppearance.BackColor : Color.Empty;
-			using (Brush back = new SolidBrush(!errorBack.IsEmpty ? errorBack : !row.RowSelectorAppearance.BackColor.IsEmpty ? row.RowSelectorAppearance.BackColor : fixedBack.IsEmpty ? SystemColors.Control : fixedBack))
-				graphics.FillRectangle(back, box);
-			graphics.DrawRectangle(SystemPens.ControlDark, box.X, box.Y, box.Width - 1, box.Height - 1);
+			Color back = !errorBack.IsEmpty ? errorBack : !row.RowSelectorAppearance.BackColor.IsEmpty ? row.RowSelectorAppearance.BackColor : fixedBack;
+			// A RowSelectorStyle (the band's, else the layout's) gives the selectors its look.
+			this.DrawHeaderFace(graphics, box, back.IsEmpty ? SystemColors.Control : back, !back.IsEmpty, row.Band.Override.RowSelectorStyle != HeaderStyle.Default ? row.Band.Override.RowSelectorStyle : this.displayLayout.Override.RowSelectorStyle, false);
 			if (inError)
 				DrawDataErrorMark(graphics, box);
+			// RowIndex numbers the data rows from 1, right of the active row's mark.
+			RowSelectorNumberStyle numbers = row.Band.Override.RowSelectorNumberStyle != RowSelectorNumberStyle.None ? row.Band.Override.RowSelectorNumberStyle : this.displayLayout.Override.RowSelectorNumberStyle;
+			if (numbers == RowSelectorNumberStyle.RowIndex && row.ListObject != null && !row.IsGroupByRow && row.Index >= 0)
+				System.Windows.Forms.TextRenderer.DrawText(graphics, (row.Index + 1).ToString(), this.Font, Rectangle.Inflate(box, -2, 0), SystemColors.ControlText, System.Windows.Forms.TextFormatFlags.Right | System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.SingleLine);
 			if (row == this.ActiveRow)
 			{
 				int middle = box.Y + box.Height / 2;
 				graphics.FillPolygon(SystemBrushes.ControlText, new[] { new Point(box.X + 5, middle - 4), new Point(box.X + 5, middle + 4), new Point(box.X + 9, middle) });
 			}
 			this.DrawFixedRowButton(graphics, row, y);
+		}
+
+		/// <summary>
+		/// A header's or row selector's face in the back colour and the HeaderStyle's plain look: Standard raised, WindowsXPCommand flat with
+		/// its right and bottom edges, Windows7 a pale blue gradient (where no back colour is set) edged blue-grey; the others edged flat (raised where asked).
+		/// </summary>
+		private void DrawHeaderFace(Graphics graphics, Rectangle bounds, Color back, bool backSet, HeaderStyle style, bool raised)
+		{
+			if (style == HeaderStyle.Windows7 && !backSet && bounds.Height > 0)
+				using (Brush brush = new System.Drawing.Drawing2D.LinearGradientBrush(bounds, Color.White, Color.FromArgb(220, 230, 244), System.Drawing.Drawing2D.LinearGradientMode.Vertical))
+					graphics.FillRectangle(brush, bounds);
+			else
+				using (Brush brush = new SolidBrush(back))
+					graphics.FillRectangle(brush, bounds);
+			if (style == HeaderStyle.Standard || (raised && style != HeaderStyle.WindowsXPCommand && style != HeaderStyle.Windows7))
+				System.Windows.Forms.ControlPaint.DrawBorder3D(graphics, bounds, System.Windows.Forms.Border3DStyle.Raised);
+			else if (style == HeaderStyle.WindowsXPCommand)
+			{
+				graphics.DrawLine(SystemPens.ControlDark, bounds.Right - 1, bounds.Top + 2, bounds.Right - 1, bounds.Bottom - 3);
+				graphics.DrawLine(SystemPens.ControlDark, bounds.Left, bounds.Bottom - 1, bounds.Right - 1, bounds.Bottom - 1);
+			}
+			else
+				using (Pen pen = new Pen(style == HeaderStyle.Windows7 ? Color.FromArgb(160, 175, 195) : SystemColors.ControlDark))
+					graphics.DrawRectangle(pen, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
 		}
 
 		/// <summary>The line under a row of a band whose AutoPreviewEnabled is on: the text of the band's AutoPreviewField cell.</summary>

@@ -21,6 +21,8 @@ namespace Infragistics.Win.UltraWinGrid
 		private LineSpace[] lineSpaces = new LineSpace[0];
 		private int[] spaceTops = new int[1];
 		private int[] lineTops = new int[0];
+		/// <summary>Each line's height: a row's RowHeight, a line for the others.</summary>
+		private int[] lineHeights = new int[0];
 		private int fixedBottomStart;
 
 		private struct LineSpace
@@ -46,17 +48,20 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.fixedBottomStart < this.lineTops.Length && this.LinesHeight > this.RowsAreaHeight ? this.LinesHeight - this.spaceTops[this.fixedBottomStart] : 0; }
 		}
 
-		/// <summary>Lays the lines out: each line LineHeight high with its spacing and separators; and finds the top band's fixed rows that stay at the bottom.</summary>
+		/// <summary>Lays the lines out: each line LineHeight high (a row its RowHeight) with its spacing and separators; and finds the top band's fixed rows that stay at the bottom.</summary>
 		private void LayOutLines(List<object> lines)
 		{
 			this.lineSpaces = new LineSpace[lines.Count];
 			this.spaceTops = new int[lines.Count + 1];
 			this.lineTops = new int[lines.Count];
+			this.lineHeights = new int[lines.Count];
 			for (int i = 0; i < lines.Count; i++)
 			{
 				this.lineSpaces[i] = this.GetLineSpace(lines, i);
 				this.lineTops[i] = this.spaceTops[i] + this.lineSpaces[i].Before;
-				this.spaceTops[i + 1] = this.lineTops[i] + this.LineHeight + this.lineSpaces[i].After;
+				UltraGridRow row = lines[i] as UltraGridRow;
+				this.lineHeights[i] = row != null && this.rowHeights.ContainsKey(row) ? this.rowHeights[row] : this.LineHeight;
+				this.spaceTops[i + 1] = this.lineTops[i] + this.lineHeights[i] + this.lineSpaces[i].After;
 			}
 			// The top band's fixed rows on the bottom stay in view there, with the add row and the summaries below them.
 			this.fixedBottomStart = lines.Count;
@@ -150,7 +155,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (space.SeparatorBefore > 0)
 				this.DrawSeparator(graphics, band, new Rectangle(left, y - space.SeparatorBefore, this.RowsAreaWidth - left, space.SeparatorBefore));
 			if (space.SeparatorAfter > 0)
-				this.DrawSeparator(graphics, band, new Rectangle(left, y + this.LineHeight, this.RowsAreaWidth - left, space.SeparatorAfter));
+				this.DrawSeparator(graphics, band, new Rectangle(left, y + this.lineHeights[index], this.RowsAreaWidth - left, space.SeparatorAfter));
 		}
 
 		private void DrawSeparator(Graphics graphics, UltraGridBand band, Rectangle bounds)

@@ -255,14 +255,16 @@ namespace Infragistics.Win.UltraWinGrid
 				target = this.rows[this.rows.Count - 1].Cells[this.rows[this.rows.Count - 1].Band.Columns.Count - 1];
 			else if (cell != null)
 			{
-				int column = cell.Row.Band.Columns.IndexOf(cell.Column);
-				int lastColumn = cell.Row.Band.Columns.Count - 1;
+				// The next or previous cell is that of the shown columns in their shown order.
+				List<UltraGridColumn> columns = cell.Row.Band.Columns.Cast<UltraGridColumn>().Where(c => !c.Hidden).OrderBy(c => c.Header.VisiblePosition).ThenBy(c => c.Index).ToList();
+				int column = columns.IndexOf(cell.Column);
+				int lastColumn = columns.Count - 1;
 				UltraGridRow next = cell.Row.GetSibling(SiblingRow.Next);
 				UltraGridRow previous = cell.Row.GetSibling(SiblingRow.Previous);
 				if (action == UltraGridAction.NextCell || action == UltraGridAction.NextCellByTab)
-					target = column < lastColumn ? cell.Row.Cells[column + 1] : next == null ? null : next.Cells[0];
+					target = column < lastColumn ? cell.Row.Cells[columns[column + 1]] : next == null ? null : next.Cells[columns[0]];
 				else if (action == UltraGridAction.PrevCell || action == UltraGridAction.PrevCellByTab)
-					target = column > 0 ? cell.Row.Cells[column - 1] : previous == null ? null : previous.Cells[lastColumn];
+					target = column > 0 ? cell.Row.Cells[columns[column - 1]] : previous == null ? null : previous.Cells[columns[lastColumn]];
 				else if (action == UltraGridAction.AboveCell)
 					target = previous == null ? null : previous.Cells[cell.Column];
 				else if (action == UltraGridAction.BelowCell)
@@ -743,6 +745,8 @@ namespace Infragistics.Win.UltraWinGrid
 					this.childBandTemplates[childBand.Key] = childBand.RowEditTemplate;
 			this.displayLayout.Bands.RemoveChildBands();
 			this.rows.Reset();
+			// A new binding shows its rows from the top.
+			this.scrollOffset = 0;
 			this.activeCell = null;
 			this.activeRow = null;
 			this.selected.Cells.Reset();
@@ -990,27 +994,11 @@ namespace Infragistics.Win.UltraWinGrid
 		internal const int BandIndent = 16;
 		private int scrollOffset;
 
-		/// <summary>A text line, or the layout's DefaultRowHeight where it is set higher; where rows size to their content (RowSizing Auto...), as high as the tallest control that draws a cell (a grid drawing a cell: as high as its rows).</summary>
+		/// <summary>A text line (headers and other lines; a row is at least as high, RowHeight).</summary>
 		internal int LineHeight
 		{
-			get
-			{
-				// Under touch metrics a line is half as high again.
-				int height = Math.Max(Infragistics.Win.Touch.UltraTouchProvider.Scale(this, this.Font.Height + 6), this.displayLayout.Override.DefaultRowHeight);
-				RowSizing sizing = this.displayLayout.Override.RowSizing;
-				if (sizing == RowSizing.AutoFixed || sizing == RowSizing.AutoFree)
-					foreach (UltraGridBand band in this.displayLayout.Bands)
-						foreach (UltraGridColumn column in band.Columns)
-						{
-							Infragistics.Win.UltraWinEditors.UltraControlContainerEditor container = column.EditorComponent as Infragistics.Win.UltraWinEditors.UltraControlContainerEditor;
-							if (container == null || container.RenderingControl == null || column.Hidden)
-								continue;
-							// A top band's rows are as high as the rendering control needs for the first row's value.
-							UltraGridRow sample = band.ParentBand == null && this.rows.Count > 0 ? this.rows[0] : null;
-							height = Math.Max(height, sample != null ? container.GetRenderingHeight(sample.Cells[column].Value, sample.Cells[column].Text) : container.RenderingControl.Height);
-						}
-				return height;
-			}
+			// Under touch metrics a line is half as high again.
+			get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, this.Font.Height + 6); }
 		}
 
 		/// <summary>The height of all the grid's lines (what a grid that draws a cell needs to show its rows).</summary>
@@ -1023,6 +1011,8 @@ namespace Infragistics.Win.UltraWinGrid
 		private List<object> GetLines()
 		{
 			List<object> lines = new List<object>();
+			this.rowHeights.Clear();
+			this.AddCaptionLine(lines);
 			this.AddGroupByBoxLines(lines);
 			this.AddAddNewBoxLines(lines);
 			AddLines(this.rows, lines);
@@ -1046,7 +1036,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Whether a top line stays in view: the group-by and add-new boxes, the top band's headers and filter row, an add row fixed on top, its rows fixed on top.</summary>
 		private bool StaysInView(object line)
 		{
-			if (line is GroupByBox || line is AddNewBox || line == this.rows || line == this.rows.FilterRow)
+			if (line is GroupByBox || line is AddNewBox || line == this.displayLayout.CaptionAppearance || line == this.rows || line == this.rows.FilterRow)
 				return true;
 			if ((line is GroupHeaderLine || line is FilterOperatorLine || line is BandHeaderLine) && ((RowsLine)line).Rows == this.rows)
 				return true;
@@ -1092,8 +1082,13 @@ namespace Infragistics.Win.UltraWinGrid
 			if (rows.Band.ColHeadersVisible)
 			{
 				this.AddGroupHeaderLine(rows, lines);
-				// The headers take the band's ColHeaderLines lines.
-				for (int headerLine = Math.Max(1, rows.Band.ColHeaderLines); headerLine > 0; headerLine--)
+				// The headers take the band's ColHeaderLines lines, or more where WrapHeaderText wraps a caption onto more.
+				int headerLines = Math.Max(1, rows.Band.ColHeaderLines);
+				bool wrap = (rows.Band.Override.WrapHeaderText != DefaultableBoolean.Default ? rows.Band.Override.WrapHeaderText : this.displayLayout.Override.WrapHeaderText) == DefaultableBoolean.True;
+				if (wrap || rows.Band.Columns.Cast<UltraGridColumn>().Any(c => !TextOrientationInfo.Horizontal.Equals(c.Header.TextOrientationResolved)))
+					foreach (KeyValuePair<UltraGridColumn, Rectangle> cell in this.GetCellBounds(rows.Band, 0))
+						headerLines = Math.Max(headerLines, this.CaptionLines(cell.Key.Header, cell.Value.Width, wrap));
+				for (int headerLine = headerLines; headerLine > 0; headerLine--)
 					lines.Add(rows);
 			}
 			if (this.ShowsFilterRow(rows.Band))
@@ -1110,9 +1105,8 @@ namespace Infragistics.Win.UltraWinGrid
 			{
 				if (row.HiddenResolved || (addRow && row == rows.AddRow))
 					continue;
-				// A row sized to its content takes as many lines as its multiline cells' wrapped text needs.
-				for (int rowLine = this.RowLineCount(row, multiLine); rowLine > 0; rowLine--)
-					lines.Add(row);
+				this.rowHeights[row] = this.RowHeight(row, multiLine);
+				lines.Add(row);
 				AddAutoPreviewLine(row, lines);
 				if (row.Expanded)
 					foreach (RowsCollection childRows in row.ChildRowsCollections)
@@ -1125,6 +1119,37 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		/// <summary>The bounds of the band's shown multiline (CellMultiLine) cells where its (else the layout's) RowSizing sizes rows to their content; none otherwise.</summary>
+		/// <summary>The lines a caption takes: as high as its turned text (TextOrientationResolved), else wrapped in the width where wrap, else one.</summary>
+		private int CaptionLines(HeaderBase header, int width, bool wrap)
+		{
+			TextOrientationInfo orientation = header.TextOrientationResolved;
+			Size size = TextRenderer.MeasureText(TurnedCaption(header), this.Font);
+			double angle = Math.Abs(orientation.Degrees) * Math.PI / 180;
+			if (!TextOrientationInfo.Horizontal.Equals(orientation))
+				return (int)Math.Ceiling((size.Width * Math.Sin(angle) + size.Height * Math.Cos(angle)) / this.LineHeight);
+			return wrap ? TextRenderer.MeasureText(header.Caption ?? string.Empty, this.Font, new Size(Math.Max(1, width - 6), 0), TextFormatFlags.WordBreak | TextFormatFlags.NoPrefix).Height / this.Font.Height : 1;
+		}
+
+		/// <summary>The caption as a turned header shows it: its characters one under another where its text flows vertically.</summary>
+		private static string TurnedCaption(HeaderBase header)
+		{
+			string caption = header.Caption ?? string.Empty;
+			return header.TextOrientationResolved.FlowDirection == TextFlowDirection.Vertical ? string.Join("\n", caption.ToCharArray()) : caption;
+		}
+
+		/// <summary>Draws a caption turned by its orientation's degrees (counterclockwise), centred in the header.</summary>
+		private static void DrawTurnedCaption(Graphics graphics, HeaderBase header, Font font, Rectangle bounds, Color color)
+		{
+			System.Drawing.Drawing2D.GraphicsState state = graphics.Save();
+			graphics.IntersectClip(bounds);
+			graphics.TranslateTransform(bounds.X + bounds.Width / 2f, bounds.Y + bounds.Height / 2f);
+			graphics.RotateTransform(-header.TextOrientationResolved.Degrees);
+			using (Brush brush = new SolidBrush(color))
+			using (StringFormat format = new StringFormat { Alignment = StringAlignment.Center, LineAlignment = StringAlignment.Center })
+				graphics.DrawString(TurnedCaption(header), font, brush, PointF.Empty, format);
+			graphics.Restore(state);
+		}
+
 		private List<KeyValuePair<UltraGridColumn, Rectangle>> AutoSizedMultiLineCells(UltraGridBand band)
 		{
 			RowSizing sizing = band.Override.RowSizing != RowSizing.Default ? band.Override.RowSizing : this.displayLayout.Override.RowSizing;
@@ -1133,18 +1158,33 @@ namespace Infragistics.Win.UltraWinGrid
 			return this.GetCellBounds(band, 0).Where(c => c.Key.CellMultiLineResolved == DefaultableBoolean.True).ToList();
 		}
 
-		/// <summary>The lines the row takes: enough for the wrapped text of its tallest multiline cell (up to RowSizingAutoMaxLines text lines where set), at least one.</summary>
-		private int RowLineCount(UltraGridRow row, List<KeyValuePair<UltraGridColumn, Rectangle>> multiLine)
+		/// <summary>The rows' heights in the lines last laid out (RowHeight).</summary>
+		private readonly Dictionary<UltraGridRow, int> rowHeights = new Dictionary<UltraGridRow, int>();
+
+		/// <summary>The row's height: a line, or the band's (else the layout's) MinRowHeight and the layout's DefaultRowHeight where higher; where rows size to their content,
+		/// as high as the wrapped text of its tallest multiline cell (up to RowSizingAutoMaxLines text lines where set) and the controls that draw its cells (a grid drawing a cell: as high as its rows).</summary>
+		private int RowHeight(UltraGridRow row, List<KeyValuePair<UltraGridColumn, Rectangle>> multiLine)
 		{
 			int maxLines = row.Band.Override.RowSizingAutoMaxLines > 0 ? row.Band.Override.RowSizingAutoMaxLines : this.displayLayout.Override.RowSizingAutoMaxLines;
-			int height = 0;
+			int height = Math.Max(this.LineHeight, Math.Max(this.displayLayout.Override.DefaultRowHeight, row.Band.Override.MinRowHeight > 0 ? row.Band.Override.MinRowHeight : this.displayLayout.Override.MinRowHeight));
 			foreach (KeyValuePair<UltraGridColumn, Rectangle> cell in multiLine)
 			{
 				int text = TextRenderer.MeasureText(row.Cells[cell.Key].Text, this.Font, new Size(Math.Max(1, cell.Value.Width - 6), 0), TextFormatFlags.WordBreak | TextFormatFlags.NoPrefix | TextFormatFlags.NoPadding).Height;
-				height = Math.Max(height, maxLines > 0 ? Math.Min(text, maxLines * this.Font.Height) : text);
+				// A text line is Font.Height and a little; a grid line is 6 higher.
+				height = Math.Max(height, (maxLines > 0 ? Math.Min(text, maxLines * this.Font.Height) : text) + 6);
 			}
-			// A text line is Font.Height and a little; a grid line is 6 higher.
-			return Math.Max(1, (height + 4 + this.LineHeight - 1) / this.LineHeight);
+			RowSizing sizing = this.displayLayout.Override.RowSizing;
+			if (sizing == RowSizing.AutoFixed || sizing == RowSizing.AutoFree)
+				foreach (UltraGridColumn column in row.Band.Columns)
+				{
+					Infragistics.Win.UltraWinEditors.UltraControlContainerEditor container = column.EditorComponent as Infragistics.Win.UltraWinEditors.UltraControlContainerEditor;
+					if (container == null || container.RenderingControl == null || column.Hidden)
+						continue;
+					// A top band's rows are as high as the rendering control needs for the first row's value.
+					UltraGridRow sample = row.Band.ParentBand == null && this.rows.Count > 0 ? this.rows[0] : null;
+					height = Math.Max(height, sample != null ? container.GetRenderingHeight(sample.Cells[column].Value, sample.Cells[column].Text) : container.RenderingControl.Height);
+				}
+			return height;
 		}
 
 		/// <summary>The bounds of the band's shown columns (ordered by visible position) on the line at y: a button column is two lines wide, a column whose width was set is that wide, the others share the rest.</summary>
@@ -1237,7 +1277,7 @@ namespace Infragistics.Win.UltraWinGrid
 			{
 				int y = this.LineTop(i);
 				UltraGridRow row = lines[i] as UltraGridRow;
-				if (row == null || row.IsGroupByRow || IsNextHeaderLine(lines, i) || y + this.LineHeight < 0 || y > this.ClientSize.Height || (i >= this.fixedLineCount && y + this.LineHeight <= this.FixedTopHeight) || (i < this.fixedBottomStart && y >= this.RowsAreaHeight - this.FixedBottomHeight))
+				if (row == null || row.IsGroupByRow || IsNextHeaderLine(lines, i) || y + this.lineHeights[i] < 0 || y > this.ClientSize.Height || (i >= this.fixedLineCount && y + this.lineHeights[i] <= this.FixedTopHeight) || (i < this.fixedBottomStart && y >= this.RowsAreaHeight - this.FixedBottomHeight))
 					continue;
 				shown.Add(new KeyValuePair<UltraGridRow, List<KeyValuePair<UltraGridColumn, Rectangle>>>(row, this.GetRowCellBounds(lines, i, row.Band)));
 			}
@@ -1252,7 +1292,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (index < 0)
 				return this.GetCardRect(row, lines);
 			int indent = row is UltraGridGroupByRow ? this.GroupByRowLeft((UltraGridGroupByRow)row) : this.RowIndent(row.Band);
-			return new Rectangle(indent, this.LineTop(index), this.ClientSize.Width - indent, HeaderLineCount(lines, index) * this.LineHeight);
+			return new Rectangle(indent, this.LineTop(index), this.ClientSize.Width - indent, HeaderLineCount(lines, index) * this.lineHeights[index]);
 		}
 
 		/// <summary>The bounds of the shown cell, or null when its row is not shown.</summary>
@@ -1318,7 +1358,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The bounds of the row's cells on the line at the index, as high as the lines the row takes.</summary>
 		private List<KeyValuePair<UltraGridColumn, Rectangle>> GetRowCellBounds(List<object> lines, int index, UltraGridBand band)
 		{
-			int height = HeaderLineCount(lines, index) * this.LineHeight;
+			int height = HeaderLineCount(lines, index) * this.lineHeights[index];
 			return this.GetCellBounds(band, this.LineTop(index)).Select(c => new KeyValuePair<UltraGridColumn, Rectangle>(c.Key, new Rectangle(c.Value.X, c.Value.Y, c.Value.Width, height))).ToList();
 		}
 
@@ -1411,12 +1451,12 @@ namespace Infragistics.Win.UltraWinGrid
 					this.DrawCardArea(e.Graphics, lines, i);
 					continue;
 				}
-				if (this.DrawGroupByLine(e.Graphics, lines, i) || this.DrawAddNewBoxLine(e.Graphics, lines, i))
+				if (this.DrawCaptionLine(e.Graphics, lines, i) || this.DrawGroupByLine(e.Graphics, lines, i) || this.DrawAddNewBoxLine(e.Graphics, lines, i))
 					continue;
 				if (this.DrawFilterOperatorLine(e.Graphics, lines, i, flags) || this.DrawGroupHeaderLine(e.Graphics, lines, i, flags) || this.DrawBandHeaderLine(e.Graphics, lines, i, flags) || this.DrawChildBandLine(e.Graphics, lines, i, flags))
 					continue;
 				int y = this.LineTop(i);
-				if (y + HeaderLineCount(lines, i) * this.LineHeight < 0 || y > this.ClientSize.Height)
+				if (y + HeaderLineCount(lines, i) * this.lineHeights[i] < 0 || y > this.ClientSize.Height)
 					continue;
 				this.DrawLineSeparators(e.Graphics, lines, i, y);
 				List<SummaryValue> summaryLine = lines[i] as List<SummaryValue>;
@@ -1442,28 +1482,27 @@ namespace Infragistics.Win.UltraWinGrid
 				Color filterBack = this.displayLayout.Override.FilterRowAppearance.BackColor;
 				if (row != null && row.ListObject == null)
 					using (Brush tint = new SolidBrush(filterRow ? (filterBack.IsEmpty ? SystemColors.Info : filterBack) : SystemColors.ControlLight))
-						e.Graphics.FillRectangle(tint, this.RowIndent(band), y, this.ClientSize.Width, this.LineHeight);
+						e.Graphics.FillRectangle(tint, this.RowIndent(band), y, this.ClientSize.Width, this.lineHeights[i]);
 				// A row appearance that takes its alpha level fills the row at that level (under its cells).
 				Color rowAlphaBack = row != null && row.ListObject != null ? this.AlphaLevelBackColor(band, o => o.RowAppearance, SystemColors.Window) : Color.Empty;
 				if (!rowAlphaBack.IsEmpty)
 					using (Brush fill = new SolidBrush(rowAlphaBack))
-						e.Graphics.FillRectangle(fill, this.RowIndent(band), y, this.RowsAreaWidth, HeaderLineCount(lines, i) * this.LineHeight);
+						e.Graphics.FillRectangle(fill, this.RowIndent(band), y, this.RowsAreaWidth, HeaderLineCount(lines, i) * this.lineHeights[i]);
 				// An empty filter row shows the layout's prompt.
 				if (filterRow && this.DrawFilterRowPrompt(e.Graphics, row, y, flags))
 					continue;
 				if (row != null && !filterRow && IsTemplateRow(row) && this.DrawTemplateAddRowPrompt(e.Graphics, row, y, flags))
 					continue;
 				if (row != null && !filterRow)
-					this.DrawRowSelector(e.Graphics, row, this.RowIndent(band), y, HeaderLineCount(lines, i) * this.LineHeight);
+					this.DrawRowSelector(e.Graphics, row, this.RowIndent(band), y, HeaderLineCount(lines, i) * this.lineHeights[i]);
 				if (row != null && this.ShowsExpansionIndicator(row))
 					DrawExpansionIndicator(e.Graphics, this.ExpansionIndicatorRect(row, y), row.Expanded);
-				// Headers and rows of several lines are that much higher, their captions (a row's multiline cells' text) wrapped.
+				// Headers of several lines are that much higher, their captions wrapped; a row is its RowHeight high, its multiline cells' text wrapped where it is higher than a line.
 				int headerLines = HeaderLineCount(lines, i);
 				foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(band, y))
 				{
 					Rectangle cellBounds = bounds.Value;
-					if (headerLines > 1)
-						cellBounds.Height = headerLines * this.LineHeight;
+					cellBounds.Height = headerLines * this.lineHeights[i];
 					Rectangle textBounds = Rectangle.Inflate(cellBounds, -3, 0);
 					if (captionRows != null)
 					{
@@ -1471,6 +1510,7 @@ namespace Infragistics.Win.UltraWinGrid
 						// A header's own appearance sets its colours, else the band's or the layout's header appearance.
 						Func<Func<Appearance, Color>, Color> headerColor = part => new[] { bounds.Key.Header.Appearance, band.Override.HeaderAppearance, this.displayLayout.Override.HeaderAppearance }.Select(a => a == null ? Color.Empty : part(a)).FirstOrDefault(c => !c.IsEmpty);
 						Color headerBack = headerSelected ? SystemColors.Highlight : headerColor(a => a.BackColor);
+						bool headerBackSet = !headerBack.IsEmpty;
 						if (headerBack.IsEmpty)
 							headerBack = SystemColors.Control;
 						// A header appearance that takes its alpha level lets a background picture show through its back colour.
@@ -1480,13 +1520,8 @@ namespace Infragistics.Win.UltraWinGrid
 						Color headerFore = headerSelected ? SystemColors.HighlightText : headerColor(a => a.ForeColor);
 						if (headerFore.IsEmpty)
 							headerFore = SystemColors.ControlText;
-						using (Brush back = new SolidBrush(headerBack))
-							e.Graphics.FillRectangle(back, cellBounds);
-						// Themed (UseOsThemes not False) headers are edged flat, unthemed ones raised.
-						if (this.UseOsThemes == DefaultableBoolean.False)
-							ControlPaint.DrawBorder3D(e.Graphics, cellBounds, Border3DStyle.Raised);
-						else
-							e.Graphics.DrawRectangle(SystemPens.ControlDark, cellBounds.X, cellBounds.Y, cellBounds.Width - 1, cellBounds.Height - 1);
+						// Themed (UseOsThemes not False) headers are edged flat, unthemed ones raised; a HeaderStyle (the band's, else the layout's) gives its own look.
+						this.DrawHeaderFace(e.Graphics, cellBounds, headerBack, headerBackSet, band.Override.HeaderStyle != HeaderStyle.Default ? band.Override.HeaderStyle : this.displayLayout.Override.HeaderStyle, this.UseOsThemes == DefaultableBoolean.False);
 						// A header shows its filter button (filter drop-down) and its sort indicator at its right end, left of the summary button.
 						Rectangle? filterButton = this.FilterButtonRect(bounds.Key, cellBounds);
 						int right = filterButton.HasValue ? filterButton.Value.Left - 2 : cellBounds.Right - (this.AllowsRowSummaries(band) ? this.LineHeight : 2);
@@ -1512,7 +1547,18 @@ namespace Infragistics.Win.UltraWinGrid
 							right -= 12;
 						}
 						textBounds.Width = Math.Max(0, right - textBounds.X);
-						TextRenderer.DrawText(e.Graphics, bounds.Key.Header.Caption, this.Font, textBounds, headerFore, headerLines > 1 ? (flags & ~TextFormatFlags.SingleLine & ~TextFormatFlags.VerticalCenter) | TextFormatFlags.WordBreak : flags);
+						// The header's font data (bold ...) comes the same way as its colours.
+						Font headerFont = new[] { bounds.Key.Header.Appearance, band.Override.HeaderAppearance, this.displayLayout.Override.HeaderAppearance }.Select(a => a == null ? null : AppearancePainting.CreateFont(this.Font, a.FontData)).FirstOrDefault(f => f != null);
+						// A draw filter may draw on the header, and in place of its caption's text element where it returns true for that.
+						HeaderUIElement headerElement = new HeaderUIElement(this.displayLayout.UIElement, bounds.Key.Header) { Rect = cellBounds };
+						this.FilterDraws(e.Graphics, headerElement, DrawPhase.BeforeDrawImageBackground);
+						bool filtered = this.FilterDraws(e.Graphics, new TextUIElement(headerElement, bounds.Key.Header.Caption) { Rect = textBounds }, DrawPhase.BeforeDrawImageBackground);
+						if (!filtered && !TextOrientationInfo.Horizontal.Equals(bounds.Key.Header.TextOrientationResolved))
+							DrawTurnedCaption(e.Graphics, bounds.Key.Header, headerFont ?? this.Font, textBounds, headerFore);
+						else if (!filtered)
+							TextRenderer.DrawText(e.Graphics, bounds.Key.Header.Caption, headerFont ?? this.Font, textBounds, headerFore, headerLines > 1 ? (flags & ~TextFormatFlags.SingleLine & ~TextFormatFlags.VerticalCenter) | TextFormatFlags.WordBreak : flags);
+						if (headerFont != null)
+							headerFont.Dispose();
 						if (this.AllowsRowSummaries(band))
 							TextRenderer.DrawText(e.Graphics, "\u03A3", this.Font, new Rectangle(cellBounds.Right - this.LineHeight, cellBounds.Y, this.LineHeight, cellBounds.Height), SystemColors.ControlText, flags | TextFormatFlags.HorizontalCenter);
 						continue;
@@ -1557,7 +1603,7 @@ namespace Infragistics.Win.UltraWinGrid
 					if (bounds.Key.Style == ColumnStyle.Button)
 					{
 						Rectangle button = Rectangle.Inflate(cellBounds, -2, -2);
-						ControlPaint.DrawButton(e.Graphics, button, ButtonState.Normal);
+						this.DrawCellButton(e.Graphics, button, band);
 						Image image = bounds.Key.CellButtonAppearance.Image as Image;
 						if (image != null)
 						{
@@ -1567,6 +1613,14 @@ namespace Infragistics.Win.UltraWinGrid
 						else
 							TextRenderer.DrawText(e.Graphics, cell.Text, this.Font, button, SystemColors.ControlText, flags | TextFormatFlags.HorizontalCenter);
 						continue;
+					}
+					// An edit button cell shows its button at its right end (as its ButtonDisplayStyle says), its text left of it.
+					if (!filterRow && bounds.Key.Style == ColumnStyle.EditButton && this.ShowsCellButton(cell))
+					{
+						Rectangle editButton = new Rectangle(cellBounds.Right - this.LineHeight, cellBounds.Y + 1, this.LineHeight - 1, cellBounds.Height - 2);
+						this.DrawCellButton(e.Graphics, editButton, band);
+						TextRenderer.DrawText(e.Graphics, "...", this.Font, editButton, SystemColors.ControlText, flags | TextFormatFlags.HorizontalCenter);
+						cellBounds.Width -= this.LineHeight;
 					}
 					// A column's own editor that gives an element of its own draws its cells.
 					if (!filterRow && this.DrawEditorElement(e.Graphics, cell, cellBounds))
@@ -1606,12 +1660,12 @@ namespace Infragistics.Win.UltraWinGrid
 					bool inError = this.CellDataError(cell) != null;
 					if (inError)
 						textBounds.Width = Math.Max(0, DataErrorMarkRect(cellBounds).Left - textBounds.X);
-					TextRenderer.DrawText(e.Graphics, cell.Text, this.Font, textBounds, highlighted ? (rowActive ? highlightFore : SystemColors.HighlightText) : fore, headerLines > 1 && bounds.Key.CellMultiLineResolved == DefaultableBoolean.True ? (flags & ~TextFormatFlags.SingleLine) | TextFormatFlags.WordBreak : flags);
+					TextRenderer.DrawText(e.Graphics, cell.Text, this.Font, textBounds, highlighted ? (rowActive ? highlightFore : SystemColors.HighlightText) : fore, cellBounds.Height > this.LineHeight && bounds.Key.CellMultiLineResolved == DefaultableBoolean.True ? (flags & ~TextFormatFlags.SingleLine) | TextFormatFlags.WordBreak : flags);
 					if (inError)
 						DrawDataErrorMark(e.Graphics, cellBounds);
 				}
 				if (row != null)
-					e.Graphics.DrawLine(SystemPens.ControlLight, this.RowIndent(band), y + headerLines * this.LineHeight - 1, this.ClientSize.Width, y + headerLines * this.LineHeight - 1);
+					e.Graphics.DrawLine(SystemPens.ControlLight, this.RowIndent(band), y + headerLines * this.lineHeights[i] - 1, this.ClientSize.Width, y + headerLines * this.lineHeights[i] - 1);
 			}
 			this.DrawRowConnectors(e.Graphics, lines);
 			e.Graphics.Clip = clip;
@@ -1659,6 +1713,39 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 			TextRenderer.DrawText(graphics, text ?? string.Empty, this.Font, area, appearance.ForeColor.IsEmpty ? SystemColors.GrayText : appearance.ForeColor,
 				TextFormatFlags.HorizontalCenter | (image != null ? TextFormatFlags.Top : TextFormatFlags.VerticalCenter) | TextFormatFlags.WordBreak | TextFormatFlags.NoPrefix);
+		}
+
+		/// <summary>A cell's button face in the band's, else the layout's ButtonStyle (Default: the system's button).</summary>
+		private void DrawCellButton(Graphics graphics, Rectangle button, UltraGridBand band)
+		{
+			UIElementButtonStyle style = band.Override.ButtonStyle != UIElementButtonStyle.Default ? band.Override.ButtonStyle : this.displayLayout.Override.ButtonStyle;
+			if (style == UIElementButtonStyle.Default)
+				ControlPaint.DrawButton(graphics, button, ButtonState.Normal);
+			else
+				StyleLook.DrawButton(graphics, button, style, null);
+		}
+
+		/// <summary>Whether the cell shows its button: always, while it or its row is active, or (OnMouseEnter, Default) while the mouse is over it.</summary>
+		private bool ShowsCellButton(UltraGridCell cell)
+		{
+			switch (cell.Column.ButtonDisplayStyle)
+			{
+				case ButtonDisplayStyle.Always:
+					return true;
+				case ButtonDisplayStyle.OnCellActivate:
+					return cell == this.ActiveCell;
+				case ButtonDisplayStyle.OnRowActivate:
+					return cell.Row == this.ActiveRow;
+				default:
+					return this.elementsUnderMouse.OfType<CellUIElement>().Any(c => c.Cell == cell);
+			}
+		}
+
+		/// <summary>Asks the draw filter whether it takes the phase of the element; true when it drew it.</summary>
+		private bool FilterDraws(Graphics graphics, UIElement element, DrawPhase phase)
+		{
+			UIElementDrawParams drawParams = new UIElementDrawParams { Graphics = graphics, Element = element, ElementDrawingRect = element.Rect, Font = this.Font, DrawPhase = phase };
+			return this.DrawFilter != null && (this.DrawFilter.GetPhasesToFilter(ref drawParams) & phase) != 0 && this.DrawFilter.DrawElement(phase, ref drawParams);
 		}
 
 		/// <summary>A draw filter that asks for the data area's element (rows and columns region) draws after it.</summary>
@@ -2054,24 +2141,42 @@ namespace Infragistics.Win.UltraWinGrid
 				this.AttachAutoComplete(combo, cell, items);
 				control = combo;
 			}
-			else if (!filterCell && cell.Column.Style == ColumnStyle.DropDownList && cell.Value is DateTime)
+			else if (!filterCell && (cell.Column.Style == ColumnStyle.DropDownList || cell.Column.EditorComponent is Infragistics.Win.UltraWinEditors.UltraDateTimeEditor) && cell.Value is DateTime)
 			{
-				// A date cell whose column allows no typing gets a date picker: its drop-down calendar picks the date, typed keys are dropped.
+				// A date cell of a date editor column, or whose column allows no typing, gets a date editor: its drop-down calendar picks the date; DropDownList drops typed keys.
 				System.Globalization.DateTimeFormatInfo format = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat;
-				DateTimePicker picker = new DateTimePicker { Format = DateTimePickerFormat.Custom, CustomFormat = format.ShortDatePattern + " " + format.LongTimePattern, Value = (DateTime)cell.Value };
+				DateTimePicker picker = new Infragistics.Win.UltraWinEditors.UltraDateTimeEditor { Format = DateTimePickerFormat.Custom, CustomFormat = format.ShortDatePattern + " " + format.LongTimePattern, Value = (DateTime)cell.Value,
+					DropDownStyle = cell.Column.Style == ColumnStyle.DropDownList ? Infragistics.Win.DropDownStyle.DropDownList : Infragistics.Win.DropDownStyle.Default };
 				picker.ValueChanged += (s, e) =>
 				{
 					this.SetEditorValue(cell, picker.Value);
 					this.RaiseCellChange(cell);
 				};
-				picker.KeyPress += (s, e) => e.Handled = true;
 				control = picker;
+			}
+			else if (!filterCell && cell.Column.EditorComponent is Infragistics.Win.UltraWinEditors.UltraWinCalc.UltraCalculatorDropDown)
+			{
+				// A calculator column's cell is edited in a calculator drop-down: its arrow (or F4) drops a calculator down whose result goes in the cell.
+				ComboBox calculator = new Infragistics.Win.UltraWinEditors.UltraWinCalc.UltraCalculatorDropDown { Text = typed ?? Convert.ToString(cell.Value) };
+				calculator.TextChanged += (s, e) =>
+				{
+					this.SetEditorValue(cell, calculator.Text);
+					this.RaiseCellChange(cell);
+				};
+				control = calculator;
 			}
 			else
 			{
 				object value = cell.Value;
 				string text = filterCell ? this.GetFilterOperandText(cell.Row, cell.Column) : value == null || value is DBNull ? string.Empty : value.ToString();
+				// A numeric editor column's cell takes digits, the sign and (with decimal places) the decimal separator only.
+				NumericUpDown numeric = filterCell ? null : cell.Column.EditorComponent as NumericUpDown;
+				Func<char, bool> refused = c => numeric != null && !char.IsControl(c) && !char.IsDigit(c) && c != '-'
+					&& (numeric.DecimalPlaces == 0 || c.ToString() != System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator);
+				if (typed != null && refused(typed[0]))
+					typed = null;
 				TextBox box = new TextBox { BorderStyle = BorderStyle.FixedSingle, Multiline = !filterCell && bounds.Value.Height > this.LineHeight, Text = typed ?? text };
+				box.KeyPress += (s, e) => e.Handled |= refused(e.KeyChar);
 				// The cell's text editor edits in this box while the cell is in edit mode (a spell checker reads it there).
 				EditorWithText textEditor = filterCell ? null : cell.EditorResolved as EditorWithText;
 				if (textEditor != null && textEditor.HostControl == null)
@@ -2093,7 +2198,7 @@ namespace Infragistics.Win.UltraWinGrid
 			control.Font = this.Font;
 			// A list is as wide as its longest line.
 			ComboBox list = control as ComboBox;
-			if (list != null)
+			if (list != null && items != null)
 				foreach (ValueListItem item in items)
 					list.DropDownWidth = Math.Max(list.DropDownWidth, TextRenderer.MeasureText(item.DisplayText ?? string.Empty, this.Font).Width + SystemInformation.VerticalScrollBarWidth + 4);
 			control.KeyDown += this.OnEditControlKeyDown;
@@ -2450,7 +2555,7 @@ namespace Infragistics.Win.UltraWinGrid
 			this.Invalidate();
 		}
 
-		/// <summary>Adds a row to the template row's list with the values its cells hold (shown in the add row's place until updated), raises InitializeRow for it, makes it active and starts the template row afresh.</summary>
+		/// <summary>Adds a row to the template row's list with the values its cells hold (shown in the add row's place and committed when updated), raises InitializeRow for it, makes it active and starts the template row afresh.</summary>
 		internal UltraGridRow AddRowFromTemplate(UltraGridRow templateRow)
 		{
 			RowsCollection rows = templateRow.ParentCollection;
@@ -2474,12 +2579,6 @@ namespace Infragistics.Win.UltraWinGrid
 					}
 				}
 			}
-			IEditableObject editable = row.ListObject as IEditableObject;
-			if (editable != null)
-				editable.EndEdit();
-			ICancelAddNew addNew = rows.List as ICancelAddNew;
-			if (addNew != null)
-				addNew.EndNew(rows.List.IndexOf(row.ListObject));
 			this.ListVersion++;
 			if (this.InitializeRow != null)
 				this.InitializeRow(this, new InitializeRowEventArgs(row, false));
@@ -2715,8 +2814,8 @@ namespace Infragistics.Win.UltraWinGrid
 			int end = index + HeaderLineCount(lines, index) - 1;
 			if (this.LineTop(index) < this.FixedTopHeight)
 				this.scrollOffset = this.lineTops[index] - this.FixedTopHeight;
-			else if (this.LineTop(end) + this.LineHeight > this.RowsAreaHeight - this.FixedBottomHeight)
-				this.scrollOffset = this.lineTops[end] + this.LineHeight - this.RowsAreaHeight + this.FixedBottomHeight;
+			else if (this.LineTop(end) + this.lineHeights[end] > this.RowsAreaHeight - this.FixedBottomHeight)
+				this.scrollOffset = this.lineTops[end] + this.lineHeights[end] - this.RowsAreaHeight + this.FixedBottomHeight;
 			this.Invalidate();
 		}
 
@@ -2732,7 +2831,7 @@ namespace Infragistics.Win.UltraWinGrid
 			return key == Keys.Up || key == Keys.Down || key == Keys.Left || key == Keys.Right || (key == Keys.Tab && this.ActiveCellIsCheckBox) || base.IsInputKey(keyData);
 		}
 
-		/// <summary>Keys: F2 edits the active cell; up and down move the active row, left and right the active cell.</summary>
+		/// <summary>Keys: F2 edits the active cell; up and down move the active row, left and right the active cell; Delete deletes rows.</summary>
 		protected override void OnKeyDown(KeyEventArgs e)
 		{
 			base.OnKeyDown(e);
@@ -2748,10 +2847,24 @@ namespace Infragistics.Win.UltraWinGrid
 				this.PerformAction(e.KeyCode == Keys.Right ? UltraGridAction.NextCell : UltraGridAction.PrevCell);
 			else if (e.Control && this.activeCell != null && this.MultiCellKey(e.KeyCode).HasValue)
 				this.PerformAction(this.MultiCellKey(e.KeyCode).Value);
+			else if (e.KeyCode == Keys.Delete && this.ActiveRow != null)
+				this.DeleteSelectedRows();
 			else
 				return;
 			e.Handled = true;
 			this.Invalidate();
+		}
+
+		/// <summary>Delete: asks the user, then deletes the selected rows (else the active row) whose band doesn't forbid it (AllowDelete) from the bound list.</summary>
+		private void DeleteSelectedRows()
+		{
+			List<UltraGridRow> rows = this.selected.Rows.Count > 0 ? this.selected.Rows.Cast<UltraGridRow>().ToList() : new List<UltraGridRow> { this.ActiveRow };
+			rows.RemoveAll(r => r.ListObject == null || (this.BandOverride(r.Band).AllowDelete != DefaultableBoolean.Default ? this.BandOverride(r.Band).AllowDelete : this.displayLayout.Override.AllowDelete) == DefaultableBoolean.False);
+			if (rows.Count == 0 || MessageBox.Show(this.FindForm(), string.Format("Delete the {0} selected row(s)?", rows.Count), "Delete Rows", MessageBoxButtons.YesNo, MessageBoxIcon.Question) != DialogResult.Yes)
+				return;
+			this.selected.Rows.Reset();
+			foreach (UltraGridRow row in rows)
+				row.Delete(false);
 		}
 
 		/// <summary>Ctrl+C, X, V, Z and Y: the multi-cell operation the key stands for, where the layout's AllowMultiCellOperations allows it.</summary>

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a control that shows and edits one cell of the row in a row edit template (a text box: the cell's text when the template shows, written back to the cell when the template closes with its changes).
+// Stand-in for the vendor control library (not its code): a control that shows and edits one cell of the row in a row edit template (a text box, or a list for a column with a value list: the cell's text when the template shows, written back to the cell when the template closes with its changes).
 using System;
 using System.ComponentModel;
 using System.Windows.Forms;
@@ -7,7 +7,7 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class UltraGridCellProxy : System.Windows.Forms.Control
 	{
-		private readonly TextBox editor = new TextBox { Dock = DockStyle.Fill };
+		private Control editor = new TextBox { Dock = DockStyle.Fill };
 
 		public UltraGridCellProxy()
 		{
@@ -32,10 +32,24 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
-		/// <summary>Shows the cell's text.</summary>
+		/// <summary>Shows the cell's text; a column with a value list (e.g. an UltraDropDown) is edited in a list of its items' texts.</summary>
 		internal void LoadFromCell()
 		{
 			UltraGridCell cell = this.Cell;
+			IValueList values = cell == null ? null : cell.Column.ValueList;
+			if (values != null && !(this.editor is ComboBox))
+			{
+				this.editor.Dispose();
+				this.editor = new ComboBox { Dock = DockStyle.Fill };
+				this.Controls.Add(this.editor);
+			}
+			if (values != null)
+			{
+				ComboBox list = (ComboBox)this.editor;
+				list.Items.Clear();
+				for (int i = 0; i < values.ItemCount; i++)
+					list.Items.Add(values.GetText(i));
+			}
 			this.editor.Text = cell == null ? string.Empty : cell.Text;
 		}
 
@@ -48,8 +62,13 @@ namespace Infragistics.Win.UltraWinGrid
 			cell.Value = this.ConvertText(cell);
 		}
 
+		/// <summary>The value of the value list's item showing the text, else the text converted to the column's type.</summary>
 		private object ConvertText(UltraGridCell cell)
 		{
+			int index = -1;
+			object value = cell.Column.ValueList == null ? null : cell.Column.ValueList.GetValue(this.editor.Text, ref index);
+			if (index >= 0)
+				return value;
 			Type type = cell.Column.DataType;
 			return type == null || type == typeof(string) || type == typeof(object) ? this.editor.Text : TypeDescriptor.GetConverter(type).ConvertFromString(this.editor.Text);
 		}

@@ -299,6 +299,9 @@ namespace Infragistics.Win.UltraWinGrid
 			System.IFormattable formattable = value as System.IFormattable;
 			if (formattable != null && !string.IsNullOrEmpty(this.Format))
 				return formattable.ToString(this.Format, null);
+			// A currency editor column shows its amounts as currency.
+			if (formattable != null && this.EditorComponent is UltraWinEditors.UltraCurrencyEditor)
+				return formattable.ToString("C", null);
 			return value.ToString();
 		}
 		public ExcludeFromColumnChooser ExcludeFromColumnChooser { get; set; }

@@ -178,6 +178,19 @@ namespace Infragistics.Win.UltraWinGrid
 			return value.GetType().FullName + ":" + Convert.ToString(value, CultureInfo.InvariantCulture);
 		}
 
+		/// <summary>What a cell sorts by in a group-by column: its group's coarse value (a date's day, month or year, the first characters), so the next sort column orders the rows inside the group.</summary>
+		internal static object SortValue(GroupByMode mode, UltraGridCell cell)
+		{
+			object value = cell.Value;
+			if (value is DateTime && (mode == GroupByMode.Date || mode == GroupByMode.Month || mode == GroupByMode.Year))
+			{
+				DateTime date = (DateTime)value;
+				return mode == GroupByMode.Date ? date.Date : new DateTime(date.Year, mode == GroupByMode.Month ? date.Month : 1, 1);
+			}
+			string text;
+			return mode >= GroupByMode.FirstCharacter && mode <= GroupByMode.First4Characters ? GroupValue(mode, value, cell.Text, out text) : value;
+		}
+
 		/// <summary>The Outlook-style range of the date: Today, Tomorrow, Yesterday, later or earlier this week, next or last week, beyond next week, older.</summary>
 		private static string OutlookDateRange(DateTime date)
 		{

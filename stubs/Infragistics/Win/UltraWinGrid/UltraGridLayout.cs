@@ -99,7 +99,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public AppearancesCollection Appearances { get; } = new AppearancesCollection();
 		public Appearance CaptionAppearance { get; set; } = new Appearance();
 		public UIElementBorderStyle BorderStyle { get; set; }
-		public DefaultableBoolean CaptionVisible { get; set; }
+		public DefaultableBoolean CaptionVisible { get { return this.captionVisible; } set { this.captionVisible = value; if (this.Grid != null) this.Grid.Invalidate(); } }
+		private DefaultableBoolean captionVisible;
 		public GroupByBox GroupByBox { get; } = new GroupByBox();
 		public EmptyRowSettings EmptyRowSettings { get; } = new EmptyRowSettings();
 		public int MaxColScrollRegions { get; set; }
@@ -368,7 +369,24 @@ namespace Infragistics.Win.UltraWinGrid
 			// The bands are shared with the copy; their sorted and group-by columns are copied as they are now.
 			clone.sortedColumnsCopy = this.sortedColumnsCopy ?? new System.Collections.Generic.List<System.Collections.Generic.List<System.Tuple<string, bool, bool>>>(
 				System.Linq.Enumerable.Select(System.Linq.Enumerable.Cast<UltraGridBand>(this.bands), b => System.Linq.Enumerable.ToList(System.Linq.Enumerable.Select(b.SortedColumns, c => System.Tuple.Create(c.Key, c.SortIndicator == SortIndicator.Descending, c.IsGroupByColumn)))));
+			// So are their row layout, column filters and columns' captions, set widths and styles, and the add-new box's state.
+			clone.bandsCopy = this.bandsCopy ?? System.Linq.Enumerable.ToList(System.Linq.Enumerable.Select(System.Linq.Enumerable.Cast<UltraGridBand>(this.bands), CopyBand));
+			clone.addNewBox = new AddNewBox { Layout = clone, Hidden = this.AddNewBox.Hidden };
 			return clone;
+		}
+
+		/// <summary>For a copy made by Clone, each band's settings (see CopyBand) when it was made.</summary>
+		private System.Collections.Generic.List<System.Xml.Linq.XElement> bandsCopy;
+
+		/// <summary>The band's row layout switch, column filters and each column's caption, width (-1 while unset), style and button display style.</summary>
+		private static System.Xml.Linq.XElement CopyBand(UltraGridBand band)
+		{
+			System.Xml.Linq.XElement copy = new System.Xml.Linq.XElement("Band", new System.Xml.Linq.XAttribute("UseRowLayout", band.UseRowLayout));
+			foreach (UltraGridColumn column in band.Columns)
+				copy.Add(new System.Xml.Linq.XElement("Column", new System.Xml.Linq.XAttribute("Key", column.Key), column.Header.Caption == null ? null : new System.Xml.Linq.XAttribute("Caption", column.Header.Caption),
+					new System.Xml.Linq.XAttribute("Width", column.WidthSet ? column.Width : -1), new System.Xml.Linq.XAttribute("Style", column.Style), new System.Xml.Linq.XAttribute("ButtonDisplayStyle", column.ButtonDisplayStyle)));
+			SaveColumnFilters(band, copy);
+			return copy;
 		}
 
 		/// <summary>For a copy made by Clone, each band's sorted columns (key, descending, group-by) when it was made.</summary>
@@ -385,7 +403,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private AddNewBox addNewBox;
 		public ColScrollRegionsCollection ColScrollRegions { get { return this.colScrollRegions ?? (this.colScrollRegions = new ColScrollRegionsCollection(this.Grid != null ? this.Grid.ActiveColScrollRegion : new ColScrollRegion())); } }
 		private ColScrollRegionsCollection colScrollRegions;
-		/// <summary>Takes the settings of the layout's Override (each settable value) from the other layout.</summary>
+		/// <summary>Takes the settings of the layout's Override (each settable value), its auto-fit style, caption visibility and add-new box's state from the other layout, and for a copy made by Clone its bands' settings.</summary>
 		public void Load(UltraGridLayout layout, PropertyCategories propertyCategories)
 		{
 			if (layout == null || layout.Override == this.Override)
@@ -401,6 +419,28 @@ namespace Infragistics.Win.UltraWinGrid
 				foreach (System.Tuple<string, bool, bool> sorted in layout.sortedColumnsCopy[i])
 					if (band.Columns.Exists(sorted.Item1))
 						band.SortedColumns.Add(sorted.Item1, sorted.Item2, sorted.Item3);
+			}
+			this.AutoFitStyle = layout.AutoFitStyle;
+			this.CaptionVisible = layout.CaptionVisible;
+			this.AddNewBox.Hidden = layout.AddNewBox.Hidden;
+			for (int i = 0; layout.bandsCopy != null && i < layout.bandsCopy.Count && i < this.bands.Count; i++)
+			{
+				UltraGridBand band = this.bands[i];
+				band.UseRowLayout = (bool)layout.bandsCopy[i].Attribute("UseRowLayout");
+				LoadColumnFilters(band, layout.bandsCopy[i]);
+				foreach (System.Xml.Linq.XElement saved in layout.bandsCopy[i].Elements("Column"))
+				{
+					if (!band.Columns.Exists((string)saved.Attribute("Key")))
+						continue;
+					UltraGridColumn column = band.Columns[(string)saved.Attribute("Key")];
+					column.Header.Caption = (string)saved.Attribute("Caption");
+					if ((int)saved.Attribute("Width") < 0)
+						column.ResetWidth();
+					else
+						column.Width = (int)saved.Attribute("Width");
+					column.Style = (ColumnStyle)Enum.Parse(typeof(ColumnStyle), (string)saved.Attribute("Style"));
+					column.ButtonDisplayStyle = (ButtonDisplayStyle)Enum.Parse(typeof(ButtonDisplayStyle), (string)saved.Attribute("ButtonDisplayStyle"));
+				}
 			}
 		}
 	}

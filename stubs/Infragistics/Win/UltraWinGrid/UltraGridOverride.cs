@@ -55,7 +55,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public Appearance FixedCellAppearance { get; set; } = new Appearance();
 		public System.Drawing.Color FixedCellSeparatorColor { get; set; }
 		public FixedHeaderIndicator FixedHeaderIndicator { get; set; }
-		public TextOrientationInfo ColumnHeaderTextOrientation { get; set; }
+		public TextOrientationInfo ColumnHeaderTextOrientation { get { return this.columnHeaderTextOrientation; } set { this.columnHeaderTextOrientation = value; this.Repaint(); } }
+		private TextOrientationInfo columnHeaderTextOrientation;
 		public TextOrientationInfo GroupHeaderTextOrientation { get; set; }
 		public string NullText { get; set; }
 		public RowFilterAction RowFilterAction { get { return this.rowFilterAction; } set { this.rowFilterAction = value; this.Repaint(); } }
@@ -111,7 +112,8 @@ namespace Infragistics.Win.UltraWinGrid
 		private FixedRowIndicator fixedRowIndicator;
 		public int DefaultColWidth { get; set; }
 		public AllowMultiCellOperation AllowMultiCellOperations { get; set; }
-		public AllowAddNew AllowAddNew { get; set; }
+		public AllowAddNew AllowAddNew { get { return this.allowAddNew; } set { this.allowAddNew = value; this.Repaint(); } }
+		private AllowAddNew allowAddNew;
 		public DefaultableBoolean AllowUpdate { get; set; }
 		public DefaultableBoolean AllowGroupCollapsing { get; set; }
 		public SelectType SelectTypeCell { get; set; }
@@ -135,7 +137,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public AllowHeaderEditing AllowEditingGroupHeaders { get; set; }
 		public HeaderClickAction HeaderClickAction { get; set; }
 		public SortDirection InitialSortDirection { get; set; }
-		public HeaderStyle HeaderStyle { get; set; }
+		public HeaderStyle HeaderStyle { get { return this.headerStyle; } set { this.headerStyle = value; this.Repaint(); } }
+		private HeaderStyle headerStyle;
 		public Appearance RowAppearance { get; set; } = new Appearance();
 		/// <summary>Made on first use (also again after being set to null, which resets it).</summary>
 		public Appearance RowAlternateAppearance
@@ -175,7 +178,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public int DefaultRowHeight { get; set; }
 		public Appearance RowSelectorHeaderAppearance { get; set; } = new Appearance();
 		public RowSelectorHeaderStyle RowSelectorHeaderStyle { get; set; }
-		public RowSelectorNumberStyle RowSelectorNumberStyle { get; set; }
+		public RowSelectorNumberStyle RowSelectorNumberStyle { get { return this.rowSelectorNumberStyle; } set { this.rowSelectorNumberStyle = value; this.Repaint(); } }
+		private RowSelectorNumberStyle rowSelectorNumberStyle;
 		public Appearance CardCaptionAppearance { get; set; } = new Appearance();
 		public Appearance SelectedCardCaptionAppearance { get; set; } = new Appearance();
 		public int CardSpacing { get; set; }
@@ -222,7 +226,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public Appearance SpecialRowSeparatorAppearance { get; set; } = new Appearance();
 		public Appearance NoVisibleRowsMessageAppearance { get; set; } = new Appearance();
 		public Appearance NoRowsInDataSourceMessageAppearance { get; set; } = new Appearance();
-		public int RowSelectorWidth { get; set; }
+		public int RowSelectorWidth { get { return this.rowSelectorWidth; } set { this.rowSelectorWidth = value; this.Repaint(); } }
+		private int rowSelectorWidth;
 		public DefaultableBoolean SummaryFooterCaptionVisible { get; set; }
 		public UIElementBorderStyle BorderStyleSummaryFooter { get; set; }
 		public UIElementBorderStyle BorderStyleSpecialRowSeparator { get { return this.borderStyleSpecialRowSeparator; } set { this.borderStyleSpecialRowSeparator = value; this.Repaint(); } }
@@ -256,9 +261,12 @@ namespace Infragistics.Win.UltraWinGrid
 		public Appearance GroupByRowHotTrackAppearance { get; set; } = new Appearance();
 		public UIElementBorderStyle BorderStyleRowSelector { get; set; }
 		public ColumnSizingArea ColumnSizingArea { get; set; }
-		public DefaultableBoolean WrapHeaderText { get; set; }
-		public HeaderStyle RowSelectorStyle { get; set; }
-		public UIElementButtonStyle ButtonStyle { get; set; }
+		public DefaultableBoolean WrapHeaderText { get { return this.wrapHeaderText; } set { this.wrapHeaderText = value; this.Repaint(); } }
+		private DefaultableBoolean wrapHeaderText;
+		public HeaderStyle RowSelectorStyle { get { return this.rowSelectorStyle; } set { this.rowSelectorStyle = value; this.Repaint(); } }
+		private HeaderStyle rowSelectorStyle;
+		public UIElementButtonStyle ButtonStyle { get { return this.buttonStyle; } set { this.buttonStyle = value; this.Repaint(); } }
+		private UIElementButtonStyle buttonStyle;
 		public GroupByRowExpansionStyle GroupByRowExpansionStyle { get; set; }
 		public GroupByRowInitialExpansionState GroupByRowInitialExpansionState { get; set; }
 		public Infragistics.Win.Layout.GridBagLayoutAllowSpanSizing AllowRowLayoutCellSpanSizing { get; set; }

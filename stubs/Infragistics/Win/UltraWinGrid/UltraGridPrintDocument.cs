@@ -1,6 +1,8 @@
 // Stand-in for the vendor control library (not its code): the print document of a grid.
 using System;
+using System.Collections.Generic;
 using System.ComponentModel;
+using System.Linq;
 using System.Drawing.Printing;
 
 namespace Infragistics.Win.UltraWinGrid
@@ -35,7 +37,8 @@ namespace Infragistics.Win.UltraWinGrid
 			e.Cancel = args.Cancel;
 		}
 
-		/// <summary>A plain page: the page header, then the top rows' cell texts, a line each, as many as fit.</summary>
+		/// <summary>A plain page: the page header, the column captions, then the top rows, a line each, as many as fit; the shown columns in their shown order,
+		/// as wide as on screen (narrowed in proportion where they are wider than the page).</summary>
 		protected override void OnPrintPage(PrintPageEventArgs e)
 		{
 			base.OnPrintPage(e);
@@ -50,18 +53,30 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 				RowsCollection rows = this.Grid == null ? null : this.Grid.Rows;
 				int count = rows == null ? 0 : rows.Count;
+				List<UltraGridColumn> columns = rows == null ? new List<UltraGridColumn>() : rows.Band.Columns.Cast<UltraGridColumn>().Where(c => !c.Hidden).OrderBy(c => c.Header.VisiblePosition).ThenBy(c => c.Index).ToList();
+				float scale = System.Math.Min(1f, bounds.Width / (float)System.Math.Max(1, columns.Sum(c => c.Width)));
+				DrawLine(e.Graphics, font, columns, c => c.Header.Caption, bounds.Left, y, scale);
+				y += font.Height;
+				e.Graphics.DrawLine(System.Drawing.Pens.Black, bounds.Left, y, bounds.Left + columns.Sum(c => c.Width) * scale, y);
 				while (this.nextRow < count && y + font.Height <= bounds.Bottom)
 				{
 					UltraGridRow row = rows[this.nextRow++];
-					System.Text.StringBuilder line = new System.Text.StringBuilder();
-					foreach (UltraGridColumn column in row.Band.Columns)
-						if (!column.Hidden)
-							line.Append(row.Cells[column].Text).Append("   ");
-					e.Graphics.DrawString(line.ToString(), font, System.Drawing.Brushes.Black, bounds.Left, y);
+					DrawLine(e.Graphics, font, columns, c => row.Cells[c].Text, bounds.Left, y, scale);
 					y += font.Height;
 				}
 				e.HasMorePages = this.nextRow < count;
 			}
+		}
+
+		/// <summary>Draws a line of texts, one a column, each cut at its column's right.</summary>
+		private static void DrawLine(System.Drawing.Graphics graphics, System.Drawing.Font font, List<UltraGridColumn> columns, Func<UltraGridColumn, string> text, float x, float y, float scale)
+		{
+			using (System.Drawing.StringFormat format = new System.Drawing.StringFormat(System.Drawing.StringFormatFlags.NoWrap) { Trimming = System.Drawing.StringTrimming.EllipsisCharacter })
+				foreach (UltraGridColumn column in columns)
+				{
+					graphics.DrawString(text(column), font, System.Drawing.Brushes.Black, new System.Drawing.RectangleF(x, y, System.Math.Max(1, column.Width * scale - 4), font.Height), format);
+					x += column.Width * scale;
+				}
 		}
 	}
 }

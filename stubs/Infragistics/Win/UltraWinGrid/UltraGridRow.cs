@@ -135,6 +135,10 @@ namespace Infragistics.Win.UltraWinGrid
 			if (this.ParentCollection != null && this.ParentCollection.AddRow == this)
 			{
 				this.ParentCollection.AddRow = null;
+				// A row added from the add row is committed to its list.
+				System.ComponentModel.ICancelAddNew addNew = this.ParentCollection.List as System.ComponentModel.ICancelAddNew;
+				if (addNew != null)
+					addNew.EndNew(this.ParentCollection.List.IndexOf(this.ListObject));
 				if (this.Grid != null)
 					this.Grid.Invalidate();
 			}

@@ -46,7 +46,14 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		/// <summary>For an appointment made from a bound row, the row (list object); else null.</summary>
 		public object BindingListObject { get; internal set; }
-		public Appearance Appearance { get; set; }
+		private Appearance appearance;
+
+		/// <summary>The appointment's own appearance (made on first use), drawn over the look's.</summary>
+		public Appearance Appearance
+		{
+			get { return this.appearance ?? (this.appearance = new Appearance()); }
+			set { this.appearance = value; }
+		}
 
 		private AppointmentRecurrence recurrence;
 

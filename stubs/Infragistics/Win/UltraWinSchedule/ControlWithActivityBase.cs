@@ -44,7 +44,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		private Appointment gestureAppointment;
-		private bool gestureResize, gestureStarted, gestureCopy;
+		private bool gestureResize, gestureStarted, gestureCopy, gestureVariance;
 		private System.Drawing.Point gesturePoint;
 		private System.DateTime gestureStart, gestureEnd;
 		private string gestureOwnerKey;
@@ -63,9 +63,10 @@ namespace Infragistics.Win.UltraWinSchedule
 			if ((System.Windows.Forms.Control.ModifierKeys & System.Windows.Forms.Keys.Control) == 0 && !selected.Contains(appointment))
 				selected.Clear();
 			selected.Add(appointment);
-			this.gestureAppointment = appointment;
+			// A locked appointment is selected but can't be moved or resized.
+			this.gestureAppointment = appointment.Locked ? null : appointment;
 			this.gestureResize = atEndEdge;
-			this.gestureStarted = false;
+			this.gestureStarted = this.gestureVariance = false;
 			this.gesturePoint = e.Location;
 			this.gestureStart = appointment.StartDateTime;
 			this.gestureEnd = appointment.EndDateTime;
@@ -107,6 +108,13 @@ namespace Infragistics.Win.UltraWinSchedule
 				return;
 			if (!this.RaiseGesture(AppointmentDragPhase.Moving))
 				return;
+			// A moved or resized occurrence becomes a changed occurrence (a variance) of its series, so it keeps its times.
+			Appointment root = appointment.RecurringAppointmentRoot;
+			if (root != null && root.Recurrence != null && !root.Recurrence.Variances.Contains(appointment))
+			{
+				root.Recurrence.Variances.Add(appointment);
+				this.gestureVariance = true;
+			}
 			appointment.StartDateTime = start;
 			appointment.EndDateTime = end;
 			appointment.OwnerKey = ownerKey;
@@ -130,6 +138,8 @@ namespace Infragistics.Win.UltraWinSchedule
 				appointment.StartDateTime = this.gestureStart;
 				appointment.EndDateTime = this.gestureEnd;
 				appointment.OwnerKey = this.gestureOwnerKey;
+				if (this.gestureVariance)
+					appointment.RecurringAppointmentRoot.Recurrence.Variances.Remove(appointment);
 			}
 			if (done && this.gestureCopy)
 			{

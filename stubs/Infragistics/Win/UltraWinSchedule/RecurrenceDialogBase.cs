@@ -176,6 +176,12 @@ namespace Infragistics.Win.UltraWinSchedule
 			Button button = new Button { Text = text, AutoSize = true, Name = text.Replace(" ", "") };
 			button.Click += (sender, e) =>
 			{
+				// A weekly pattern needs a day ticked: without one the dialog says so and stays open.
+				if (result == this.acceptResult && this.weekly.Checked && !Array.Exists(this.days, day => day.Checked))
+				{
+					MessageBox.Show(this, "Select at least one day of the week for a weekly pattern.", this.Text);
+					return;
+				}
 				this.Result = result;
 				if (result == this.acceptResult)
 					this.Accept();

@@ -15,8 +15,55 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		public string Name { get; set; }
 		public string Key { get; set; }
-		public System.DateTime StartDateTime { get; set; }
-		public System.TimeSpan Duration { get; set; }
+		private System.DateTime startDateTime;
+		private System.TimeSpan duration;
+
+		/// <summary>The task's start; a change moves its successors as their dependencies need.</summary>
+		public System.DateTime StartDateTime
+		{
+			get { return this.startDateTime; }
+			set { this.startDateTime = value; this.MoveSuccessors(); }
+		}
+
+		/// <summary>The task's length; a change moves its successors as their dependencies need.</summary>
+		public System.TimeSpan Duration
+		{
+			get { return this.duration; }
+			set { this.duration = value; this.MoveSuccessors(); }
+		}
+
+		/// <summary>Moves each task of the calendar that depends on this one to the earliest start its dependency type allows, where it starts sooner.</summary>
+		private void MoveSuccessors()
+		{
+			if (this.CalendarInfo != null)
+				this.MoveSuccessors(this.CalendarInfo.Tasks);
+		}
+
+		private void MoveSuccessors(TasksCollection tasks)
+		{
+			foreach (Task successor in tasks)
+			{
+				foreach (TaskDependency dependency in successor.Dependencies)
+				{
+					if (dependency.Predecessor != this)
+						continue;
+					TaskDependencyType type = dependency.DependencyType;
+					System.DateTime earliest = type == TaskDependencyType.FinishToStart ? this.EndDateTime : type == TaskDependencyType.StartToStart ? this.StartDateTime
+						: (type == TaskDependencyType.FinishToFinish ? this.EndDateTime : this.StartDateTime) - successor.Duration;
+					if (successor.StartDateTime < earliest)
+						successor.MoveBy(earliest - successor.StartDateTime);
+				}
+				this.MoveSuccessors(successor.Tasks);
+			}
+		}
+
+		/// <summary>Moves the task and its child tasks (a summary task's work) by the time.</summary>
+		private void MoveBy(System.TimeSpan time)
+		{
+			this.StartDateTime += time;
+			foreach (Task child in this.Tasks)
+				child.MoveBy(time);
+		}
 		public bool Milestone { get; set; }
 		public TaskConstraint Constraint { get; set; }
 

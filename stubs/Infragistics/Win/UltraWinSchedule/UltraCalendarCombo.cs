@@ -14,6 +14,67 @@ namespace Infragistics.Win.UltraWinSchedule
 			// Until a Format is set the date shows as a short date.
 			this.CustomFormat = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern;
 			Infragistics.Win.UltraWinEditors.UltraDateTimeEditor.ShowCalendarDays(this);
+			Control calendar = this.DropDownCalendar;
+			if (calendar != null)
+			{
+				calendar.Paint += this.PaintDateButtons;
+				calendar.MouseDown += this.ClickDateButton;
+			}
+		}
+
+		/// <summary>The drop-down calendar (Mono's, the picker's own).</summary>
+		private MonthCalendar DropDownCalendar
+		{
+			get { return typeof(DateTimePicker).GetField("month_calendar", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic)?.GetValue(this) as MonthCalendar; }
+		}
+
+		/// <summary>The date button area: the drop-down calendar's bottom (today) line, while DateButtonAreaVisible and there are date buttons; else empty.</summary>
+		private System.Drawing.Rectangle DateButtonArea(MonthCalendar calendar)
+		{
+			int bottom = calendar.ClientSize.Height, x = calendar.ClientSize.Width / 2;
+			while (bottom > 0 && calendar.HitTest(x, bottom - 1).HitArea != MonthCalendar.HitArea.TodayLink)
+				bottom--;
+			int top = bottom;
+			while (top > 0 && calendar.HitTest(x, top - 1).HitArea == MonthCalendar.HitArea.TodayLink)
+				top--;
+			return this.DateButtonAreaVisible && this.DateButtons.Count > 0 ? new System.Drawing.Rectangle(0, top, calendar.ClientSize.Width, bottom - top) : System.Drawing.Rectangle.Empty;
+		}
+
+		/// <summary>The bounds of the date button (equal shares of the area).</summary>
+		private System.Drawing.Rectangle DateButtonBounds(System.Drawing.Rectangle area, int index)
+		{
+			int width = area.Width / this.DateButtons.Count;
+			return new System.Drawing.Rectangle(area.X + index * width, area.Y, width, area.Height);
+		}
+
+		/// <summary>Draws the date buttons over the drop-down calendar's today line, each with its caption ("Today" for a Today button without one).</summary>
+		private void PaintDateButtons(object sender, PaintEventArgs e)
+		{
+			System.Drawing.Rectangle area = this.DateButtonArea((MonthCalendar)sender);
+			for (int i = 0; !area.IsEmpty && i < this.DateButtons.Count; i++)
+			{
+				DateButton button = this.DateButtons[i];
+				System.Drawing.Rectangle bounds = this.DateButtonBounds(area, i);
+				ControlPaint.DrawButton(e.Graphics, bounds, ButtonState.Normal);
+				TextRenderer.DrawText(e.Graphics, string.IsNullOrEmpty(button.Caption) && button.Type == DateButtonType.Today ? "Today" : button.Caption, ((Control)sender).Font, bounds, System.Drawing.SystemColors.ControlText,
+					TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.EndEllipsis);
+			}
+		}
+
+		/// <summary>A click on a date button picks its date (today for a Today button), activates or selects that day of the CalendarInfo as its Action says, and closes the drop-down.</summary>
+		private void ClickDateButton(object sender, MouseEventArgs e)
+		{
+			System.Drawing.Rectangle area = this.DateButtonArea((MonthCalendar)sender);
+			if (e.Button != MouseButtons.Left || !area.Contains(e.Location))
+				return;
+			DateButton button = this.DateButtons[Math.Min(this.DateButtons.Count - 1, (e.X - area.X) * this.DateButtons.Count / Math.Max(1, area.Width))];
+			DateTime date = button.Type == DateButtonType.Today ? DateTime.Today : button.Date.Date;
+			if (this.CalendarInfo != null && button.Action != DateButtonAction.None)
+				this.CalendarInfo.ActivateDay(date);
+			if (this.CalendarInfo != null && button.Action == DateButtonAction.SelectDay)
+				this.CalendarInfo.GetDay(date, true).Selected = true;
+			this.Value = date;
+			typeof(DateTimePicker).GetMethod("HideMonthCalendar", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic)?.Invoke(this, null);
 		}
 
 		public DateButtonsCollection DateButtons { get; } = new DateButtonsCollection();

@@ -457,6 +457,10 @@ namespace Infragistics.Win.UltraWinSchedule
 				show();
 				// An occurrence opened alone has no recurrence of its own.
 				recurrence.Enabled = appointment.RecurringAppointmentRoot == null;
+				// A locked appointment can't be changed: it opens read-only.
+				if (appointment.Locked)
+					foreach (System.Windows.Forms.Control field in new System.Windows.Forms.Control[] { subject, start, end, description, save, recurrence })
+						field.Enabled = false;
 				recurrence.Click += (sender, args) =>
 				{
 					this.DisplayAppointmentRecurrenceDialog(appointment);
@@ -466,6 +470,12 @@ namespace Infragistics.Win.UltraWinSchedule
 				};
 				save.Click += (sender, args) =>
 				{
+					// An end before the start is refused; the dialog stays open.
+					if (end.Value < start.Value)
+					{
+						System.Windows.Forms.MessageBox.Show(dialog, "The end time you entered occurs before the start time.", dialog.Text);
+						return;
+					}
 					string oldSubject = appointment.Subject, oldDescription = appointment.Description;
 					System.DateTime oldStart = appointment.StartDateTime, oldEnd = appointment.EndDateTime;
 					appointment.Subject = subject.Text;

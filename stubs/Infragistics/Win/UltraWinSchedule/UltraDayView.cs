@@ -431,7 +431,16 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.Invalidate();
 		}
 
-		/// <summary>While there are more slots than show, a scroll bar right of them moves them (set while the view paints: only what changed, and its own changes start no scroll).</summary>
+		/// <summary>A resize arranges the scroll bars at once (a shrunk view gets no paint) and redraws the view.</summary>
+		protected override void OnResize(System.EventArgs e)
+		{
+			base.OnResize(e);
+			this.ArrangeSlotScrolling();
+			this.ArrangeGroupScrolling();
+			this.Invalidate();
+		}
+
+		/// <summary>While there are more slots than show, a scroll bar right of them moves them (set on resize and while the view paints: only what changed, and its own changes start no scroll).</summary>
 		private void ArrangeSlotScrolling()
 		{
 			bool needed = this.TimeSlots.Count > this.ShownSlots;

@@ -127,13 +127,17 @@ namespace Infragistics.Win.UltraWinSchedule
 			MonthViewMulti.DayUIElement day = this.FindElement<MonthViewMulti.DayUIElement>(this.UIElement, e.Location, false);
 			if (manager == null)
 			{
-				// The control selects the clicked day itself (Ctrl adds it to the selection) and makes it the active day.
+				// The control selects the clicked day itself (Ctrl adds it to the selection) and makes it the active day;
+				// with extended day selection Shift selects from the day clicked before to it, and a drag to the day under the mouse.
 				if (day == null || !day.Day.EnabledResolved)
 					return;
 				if ((System.Windows.Forms.Control.ModifierKeys & System.Windows.Forms.Keys.Control) == 0)
 					this.CalendarInfo.ClearSelectedDays(null);
-				day.Day.Selected = true;
-				this.CalendarInfo.ActivateDay(day.Day.Date);
+				bool extended = this.CalendarInfo.SelectTypeDay == SelectType.Extended || this.CalendarInfo.SelectTypeDay == SelectType.ExtendedAutoDrag;
+				if (!extended || (System.Windows.Forms.Control.ModifierKeys & System.Windows.Forms.Keys.Shift) == 0 || !this.pivotDate.HasValue)
+					this.pivotDate = day.Day.Date;
+				this.dragPivot = extended;
+				this.SelectFromPivot(day.Day.Date);
 				return;
 			}
 			MonthViewMulti.WeekUIElement week = day == null ? this.FindElement<MonthViewMulti.WeekUIElement>(this.UIElement, e.Location, false) : null;
@@ -161,6 +165,12 @@ namespace Infragistics.Win.UltraWinSchedule
 				return;
 			}
 			Infragistics.Shared.ISelectionManager manager = this as Infragistics.Shared.ISelectionManager;
+			MonthViewMulti.DayUIElement over = this.dragPivot && e.Button == System.Windows.Forms.MouseButtons.Left ? this.FindElement<MonthViewMulti.DayUIElement>(this.UIElement, e.Location, false) : null;
+			if (over != null && over.Day.EnabledResolved && over.Day != this.CalendarInfo.ActiveDay)
+			{
+				this.CalendarInfo.ClearSelectedDays(null);
+				this.SelectFromPivot(over.Day.Date);
+			}
 			if (manager == null || this.dragItem == null || e.Button != System.Windows.Forms.MouseButtons.Left)
 				return;
 			Infragistics.Shared.ISelectableItem item = manager.ItemNearestPoint(e.Location, this.dragItem);
@@ -175,6 +185,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 			base.OnMouseUp(e);
 			this.panFromX = -1;
+			this.dragPivot = false;
 			Infragistics.Shared.ISelectionManager manager = this as Infragistics.Shared.ISelectionManager;
 			if (manager == null || this.dragItem == null)
 				return;
@@ -184,6 +195,17 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		private int panFromX = -1;
+		private System.DateTime? pivotDate;
+		private bool dragPivot;
+
+		/// <summary>Selects the days from the pivot to the date and makes the date the active day.</summary>
+		private void SelectFromPivot(System.DateTime date)
+		{
+			System.DateTime first = date < this.pivotDate.Value ? date : this.pivotDate.Value, last = date < this.pivotDate.Value ? this.pivotDate.Value : date;
+			for (System.DateTime d = first; d <= last; d = d.AddDays(1))
+				this.CalendarInfo.GetDay(d, true).Selected = true;
+			this.CalendarInfo.ActivateDay(date);
+		}
 		private System.DateTime panFromMonth;
 
 		/// <summary>Shows the months from the month the given number of months after the one given.</summary>
@@ -312,31 +334,51 @@ namespace Infragistics.Win.UltraWinSchedule
 		protected override void OnPaint(System.Windows.Forms.PaintEventArgs e)
 		{
 			base.OnPaint(e);
-			this.Paint(e.Graphics, this.UIElement);
+			// The control's appearance fills it and gives the font; the look's appearances fill the months, headers, weeks and days.
+			this.FillWith(e.Graphics, this.ClientRectangle, this.Appearance);
+			using (System.Drawing.Font font = AppearancePainting.CreateFont(this.Font, this.Appearance.FontData))
+				this.Paint(e.Graphics, this.UIElement, font ?? this.Font);
 		}
 
-		private void Paint(System.Drawing.Graphics g, Infragistics.Win.UIElement element)
+		/// <summary>Whether the calendar's selected date ranges (its alternate ones where the control uses those) hold the day.</summary>
+		private bool IsSelected(Day day)
+		{
+			return System.Linq.Enumerable.Any(this.UseAlternateSelectedDateRanges ? this.CalendarInfo.AlternateSelectedDateRanges : this.CalendarInfo.SelectedDateRanges, range => range.StartDate <= day.Date && day.Date <= range.EndDate);
+		}
+
+		private void Paint(System.Drawing.Graphics g, Infragistics.Win.UIElement element, System.Drawing.Font font)
 		{
 			element.VerifyChildElements();
+			UltraCalendarLook calendarLook = this.CalendarLook;
+			this.FillWith(g, element.Rect, element is MonthViewMulti.MonthUIElement ? calendarLook.MonthAppearance : element is MonthViewMulti.DayOfWeekHeaderUIElement ? calendarLook.DayOfWeekHeaderAppearance : element is MonthViewMulti.WeekUIElement ? calendarLook.WeekAppearance : null);
 			foreach (Infragistics.Win.UIElement child in element.ChildElements)
 			{
 				TextUIElement text = child as TextUIElement;
 				if (text != null)
 				{
 					MonthViewMulti.DayUIElement day = element as MonthViewMulti.DayUIElement;
+					this.FillWith(g, text.Rect, element is MonthViewMulti.MonthUIElement ? calendarLook.MonthHeaderAppearance : element is MonthViewMulti.WeekUIElement ? calendarLook.WeekHeaderAppearance : null);
+					if (day != null)
+					{
+						this.FillWith(g, day.Rect, calendarLook.DayAppearance);
+						this.FillWith(g, day.Rect, day.IsTrailingDay ? calendarLook.TrailingDayAppearance : day.Date == System.DateTime.Today ? calendarLook.TodayAppearance : null);
+					}
 					// A day is offered to the draw filter first; the colours it sets fill the day and draw its number.
 					AppearanceData look = new AppearanceData();
 					if (day != null && this.FilterDraw(day, g, DrawPhase.BeforeDrawElement, ref look))
 						continue;
 					if (day != null)
 						this.FillLook(g, day.Rect, look);
-					if (day != null && !day.IsTrailingDay && day.Day.Selected)
+					if (day != null && !day.IsTrailingDay && this.IsSelected(day.Day))
+					{
 						g.FillRectangle(System.Drawing.SystemBrushes.Highlight, day.Rect);
+						this.FillWith(g, day.Rect, calendarLook.SelectedDayAppearance);
+					}
 					bool grey = day != null && (day.IsTrailingDay || !day.Day.EnabledResolved);
-					System.Windows.Forms.TextRenderer.DrawText(g, text.Text, this.Font, text.Rect, grey ? System.Drawing.SystemColors.GrayText : day != null && !day.IsTrailingDay && day.Day.Selected ? System.Drawing.SystemColors.HighlightText : !look.ForeColor.IsEmpty ? look.ForeColor : this.ForeColor,
+					System.Windows.Forms.TextRenderer.DrawText(g, text.Text, font, text.Rect, grey ? System.Drawing.SystemColors.GrayText : day != null && !day.IsTrailingDay && this.IsSelected(day.Day) ? System.Drawing.SystemColors.HighlightText : !look.ForeColor.IsEmpty ? look.ForeColor : this.ForeColor,
 						System.Windows.Forms.TextFormatFlags.HorizontalCenter | System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.SingleLine);
 				}
-				this.Paint(g, child);
+				this.Paint(g, child, font);
 			}
 		}
 	}

@@ -315,16 +315,6 @@ namespace Infragistics.Win.UltraWinSchedule
 			return this.HitCell(x, y, out row, out column) && row < 0 ? new DayOfWeek(this.FirstShownDate.AddDays(column).DayOfWeek) : null;
 		}
 
-		private readonly System.Collections.Generic.HashSet<Appearance> watchedAppearances = new System.Collections.Generic.HashSet<Appearance>();
-
-		/// <summary>Fills the rectangle with the look's appearance (its back colour, gradient, image); a later change of the appearance draws the view again.</summary>
-		private void FillWith(System.Drawing.Graphics g, System.Drawing.Rectangle rect, Appearance appearance)
-		{
-			if (this.watchedAppearances.Add(appearance))
-				appearance.Changed += (sender, e) => this.Invalidate();
-			AppearancePainting.FillBackground(g, rect, appearance);
-		}
-
 		protected override void OnPaint(System.Windows.Forms.PaintEventArgs e)
 		{
 			base.OnPaint(e);
@@ -332,11 +322,14 @@ namespace Infragistics.Win.UltraWinSchedule
 			System.Drawing.Graphics g = e.Graphics;
 			System.Windows.Forms.TextFormatFlags flags = System.Windows.Forms.TextFormatFlags.Left | System.Windows.Forms.TextFormatFlags.SingleLine | System.Windows.Forms.TextFormatFlags.EndEllipsis;
 			UltraCalendarLook look = this.CalendarLook;
+			// The control's own appearance (its back colour, background picture) under the days.
+			this.FillWith(g, this.ClientRectangle, this.Appearance);
 			for (int column = 0; column < 7; column++)
 			{
 				System.Drawing.Rectangle header = new System.Drawing.Rectangle(column * cell.Width, 0, cell.Width, HeaderHeight);
 				g.FillRectangle(System.Drawing.SystemBrushes.Control, header);
 				this.FillWith(g, header, look.DayOfWeekHeaderAppearance);
+				this.FillWith(g, header, look.DaysOfWeekLook[this.FirstShownDate.AddDays(column).DayOfWeek].HeaderAppearance);
 				System.Windows.Forms.TextRenderer.DrawText(g, this.FirstShownDate.AddDays(column).DayOfWeek.ToString(), this.Font, header, this.ForeColor, flags | System.Windows.Forms.TextFormatFlags.VerticalCenter);
 			}
 			for (int row = 0; row < this.WeeksShown; row++)
@@ -352,14 +345,20 @@ namespace Infragistics.Win.UltraWinSchedule
 					AppearanceData dayLook = new AppearanceData(), numberLook = new AppearanceData();
 					if (this.FilterDraw(day, g, DrawPhase.BeforeDrawElement, ref dayLook))
 						continue;
-					// The look's day appearance (today's over it), then the draw filter's colour.
+					// The look's day appearance, its day of the week's, week's and date's over it (today's over them), then the draw filter's colour.
+					Week week = new Week(this.FirstShownDate.AddDays(row * 7));
+					DayLook dateLook = look.GetDayLook(date, true);
 					this.FillWith(g, bounds, look.DayAppearance);
+					this.FillWith(g, bounds, look.DaysOfWeekLook[date.DayOfWeek].Appearance);
+					this.FillWith(g, bounds, look.GetWeekLook(week.WeekNumber, week.Year.YearNumber).DayAppearance);
+					this.FillWith(g, bounds, dateLook.Appearance as Appearance);
 					if (date == System.DateTime.Today)
 						this.FillWith(g, bounds, look.TodayAppearance);
 					this.FillLook(g, bounds, dayLook);
 					g.DrawRectangle(System.Drawing.SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
 					bool numberDrawn = this.FilterDraw(number, g, DrawPhase.BeforeDrawElement, ref numberLook);
 					this.FillWith(g, number.Rect, look.DayHeaderAppearance);
+					this.FillWith(g, number.Rect, dateLook.HeaderAppearance);
 					this.FillLook(g, number.Rect, numberLook);
 					// The calendar's active day shows its date line highlighted.
 					bool active = this.CalendarInfo.ActiveDay != null && this.CalendarInfo.ActiveDay.Date == date;
@@ -378,6 +377,7 @@ namespace Infragistics.Win.UltraWinSchedule
 						// Each activity line takes the look's appearance for its kind (the selected one's where it is selected) and a selected one is framed.
 						bool selected = activity is Appointment ? this.CalendarInfo.SelectedAppointments.Contains((Appointment)activity) : activity is Note && System.Linq.Enumerable.Contains(this.CalendarInfo.SelectedNotes, (Note)activity);
 						this.FillWith(g, line, activity is Holiday ? look.HolidayAppearance : activity is Appointment ? (selected ? look.SelectedAppointmentAppearance : look.AppointmentAppearance) : (selected ? look.SelectedNoteAppearance : look.NoteAppearance));
+						this.FillWith(g, line, activity is Holiday ? ((Holiday)activity).Appearance : activity is Appointment ? ((Appointment)activity).Appearance : ((Note)activity).Appearance);
 						if (selected)
 							g.DrawRectangle(System.Drawing.SystemPens.Highlight, line.X, line.Y, line.Width - 1, line.Height - 1);
 						System.Windows.Forms.TextRenderer.DrawText(g, text, this.Font, line, dayLook.ForeColor.IsEmpty ? this.ForeColor : dayLook.ForeColor, flags);

@@ -92,6 +92,16 @@ namespace Infragistics.Win.UltraWinSchedule
 			return drawn;
 		}
 
+		private readonly System.Collections.Generic.HashSet<Appearance> watchedAppearances = new System.Collections.Generic.HashSet<Appearance>();
+
+		/// <summary>Fills the rectangle with the look's appearance (its back colour, gradient, image); a later change of the appearance draws the view again.</summary>
+		internal void FillWith(System.Drawing.Graphics g, System.Drawing.Rectangle rect, Appearance appearance)
+		{
+			if (appearance != null && this.watchedAppearances.Add(appearance))
+				appearance.Changed += (sender, e) => this.Invalidate();
+			AppearancePainting.FillBackground(g, rect, appearance);
+		}
+
 		/// <summary>Fills the rectangle with the back colour the draw filter set, if any.</summary>
 		internal void FillLook(System.Drawing.Graphics g, System.Drawing.Rectangle rect, AppearanceData look)
 		{

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): prints a calendar's appointments (a plain page: one appointment a line, in date order, with the footer's texts; the print style and template views are kept, not drawn).
+// Stand-in for the vendor control library (not its code): prints a calendar's appointments (a plain page: one appointment a line, in date order, under a heading per day, week or month as the print style asks, with the footer's texts; the template views are kept, not drawn).
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
@@ -96,8 +96,18 @@ namespace Infragistics.Win.UltraWinSchedule
 					if (this.PrintRange != SchedulePrintRange.Specified || (appointment.StartDateTime.Date >= this.StartDate.Date && appointment.StartDateTime.Date <= this.EndDate.Date))
 						appointments.Add(appointment);
 				appointments.Sort((a, b) => a.StartDateTime.CompareTo(b.StartDateTime));
+				string period = null;
 				foreach (Appointment appointment in appointments)
+				{
+					// Daily, Weekly and Monthly put the appointments under a heading for each day, week or month.
+					DateTime day = appointment.StartDateTime.Date;
+					string heading = this.PrintStyle == SchedulePrintStyle.Daily ? day.ToLongDateString()
+						: this.PrintStyle == SchedulePrintStyle.Weekly ? "Week of " + day.AddDays(-(int)day.DayOfWeek).ToShortDateString()
+						: this.PrintStyle == SchedulePrintStyle.Monthly ? day.ToString("Y") : null;
+					if (heading != null && heading != period)
+						this.lines.Add(period = heading);
 					this.lines.Add(appointment.StartDateTime.ToString("g") + " - " + appointment.EndDateTime.ToString("g") + "   " + appointment.Subject);
+				}
 			}
 			this.nextLine = 0;
 			this.page = 0;

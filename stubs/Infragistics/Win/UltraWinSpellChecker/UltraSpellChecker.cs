@@ -212,7 +212,11 @@ namespace Infragistics.Win.UltraWinSpellChecker
 				control.TextChanged += delegate { this.Underline(control); };
 				control.SizeChanged += delegate { this.Underline(control); };
 				if (control is RichTextBox)
+				{
 					((RichTextBox)control).VScroll += delegate { this.Underline(control); };
+					// A format change moves the words without changing the text: the box redraws them, and the marks follow once it has.
+					control.Invalidated += delegate { if (!this.remarking.Contains(control)) { this.remarking.Add(control); control.BeginInvoke((MethodInvoker)delegate { this.remarking.Remove(control); this.Underline(control); }); } };
+				}
 				// The text is laid out only after the handle is made.
 				control.HandleCreated += delegate { control.BeginInvoke((MethodInvoker)delegate { this.Underline(control); }); };
 			}
@@ -222,6 +226,8 @@ namespace Infragistics.Win.UltraWinSpellChecker
 			if (control.IsHandleCreated)
 				control.BeginInvoke((MethodInvoker)delegate { this.Underline(control); });
 		}
+
+		private readonly System.Collections.Generic.List<Control> remarking = new System.Collections.Generic.List<Control>();
 
 		/// <summary>Marks the misspelt words of a checked text box or rich text box (AsYouType mode), leaving its text, formatting and selection as they are.</summary>
 		private void Underline(Control control)
@@ -234,16 +240,10 @@ namespace Infragistics.Win.UltraWinSpellChecker
 		/// <summary>A text box draws no text styles, and a rich text box's styles belong to its document: a thin red panel on the box lies under each misspelt word it shows.</summary>
 		private void MarkTextBox(TextBoxBase box, bool check)
 		{
-			foreach (Control mark in System.Linq.Enumerable.ToList(System.Linq.Enumerable.Where(System.Linq.Enumerable.Cast<Control>(box.Controls), c => c.Tag == this)))
-			{
-				box.Controls.Remove(mark);
-				mark.Dispose();
-			}
-			if (!check || !box.IsHandleCreated)
-				return;
+			System.Collections.Generic.List<System.Drawing.Rectangle> marks = new System.Collections.Generic.List<System.Drawing.Rectangle>();
 			// The words of a rich text box have fonts of their own: a copy of its document tells them, so its selection stays.
 			RichTextBox fonts = null;
-			for (Error error = this.FindError(box.Text, 0); error != null; error = this.FindError(box.Text, error.EndIndex + 1))
+			for (Error error = check && box.IsHandleCreated ? this.FindError(box.Text, 0) : null; error != null; error = this.FindError(box.Text, error.EndIndex + 1))
 			{
 				System.Drawing.Font font = box.Font;
 				if (box is RichTextBox)
@@ -256,10 +256,21 @@ namespace Infragistics.Win.UltraWinSpellChecker
 				int width = TextRenderer.MeasureText(error.CheckedWord, font, System.Drawing.Size.Empty, TextFormatFlags.NoPadding).Width;
 				int top = start.Y + font.Height;
 				if (start.X >= 0 && start.X < box.ClientSize.Width && top >= 0 && top + 2 <= box.ClientSize.Height)
-					box.Controls.Add(new Panel { BackColor = System.Drawing.Color.Red, Bounds = new System.Drawing.Rectangle(start.X, top, width, 2), Tag = this });
+					marks.Add(new System.Drawing.Rectangle(start.X, top, width, 2));
 			}
 			if (fonts != null)
 				fonts.Dispose();
+			// Marks already where they belong stay (so that laying them out again ends).
+			System.Collections.Generic.List<Control> old = System.Linq.Enumerable.ToList(System.Linq.Enumerable.Where(System.Linq.Enumerable.Cast<Control>(box.Controls), c => c.Tag == this));
+			if (System.Linq.Enumerable.SequenceEqual(System.Linq.Enumerable.Select(old, c => c.Bounds), marks))
+				return;
+			foreach (Control mark in old)
+			{
+				box.Controls.Remove(mark);
+				mark.Dispose();
+			}
+			foreach (System.Drawing.Rectangle bounds in marks)
+				box.Controls.Add(new Panel { BackColor = System.Drawing.Color.Red, Bounds = bounds, Tag = this });
 		}
 
 		/// <summary>Underlines again after the user dictionary or the ignored words changed.</summary>

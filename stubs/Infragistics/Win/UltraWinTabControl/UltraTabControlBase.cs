@@ -319,8 +319,8 @@ namespace Infragistics.Win.UltraWinTabControl
 					if (!clientBack.IsEmpty)
 						tab.TabPage.BackColor = clientBack;
 					tab.TabPage.BringToFront();
-					// The shared controls show on whichever page is selected.
-					foreach (Control shared in this.SharedControls)
+					// The shared controls show on whichever page is selected, in the front-to-back order they had (so docking keeps its order).
+					foreach (Control shared in this.SharedControls.Cast<Control>().OrderBy(c => c.Parent == null ? 0 : c.Parent.Controls.GetChildIndex(c)).ToList())
 					{
 						// A shared control the tab excludes waits on the (hidden) shared controls page.
 						if (tab.ExcludedSharedControls.Contains(shared))
@@ -426,7 +426,7 @@ namespace Infragistics.Win.UltraWinTabControl
 		private int GetTabWidth(UltraTab tab)
 		{
 			bool fixedWidth = this.TabSize.Width > 0 && (this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.SingleRowFixed || this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowFixed);
-			int width = fixedWidth ? this.TabSize.Width : TextRenderer.MeasureText(tab.Text ?? string.Empty, this.Font).Width + 20 + 2 * Math.Max(0, this.TabPadding.Width) + (this.TabsHaveCloseButtons ? CloseGlyphWidth : 0);
+			int width = fixedWidth ? this.TabSize.Width : TextRenderer.MeasureText(tab.Text ?? string.Empty, this.Font).Width + 20 + 2 * Math.Max(0, this.TabPadding.Width) + (this.TabsHaveCloseButtons ? CloseGlyphWidth : 0) + (this.Appearance.Image is Image ? 19 : 0);
 			if (this.MinTabWidth > 0)
 				width = Math.Max(width, this.MinTabWidth);
 			if (this.MaxTabWidth > 0)
@@ -701,6 +701,25 @@ namespace Infragistics.Win.UltraWinTabControl
 				this.TabPageResized(this, new TabPageResizedEventArgs(this.selectedTab.TabPage));
 		}
 
+		protected override void OnHandleCreated(EventArgs e)
+		{
+			base.OnHandleCreated(e);
+			AnimatedImageManager.ImageFrameChanged += this.OnImageFrameChanged;
+		}
+
+		protected override void OnHandleDestroyed(EventArgs e)
+		{
+			AnimatedImageManager.ImageFrameChanged -= this.OnImageFrameChanged;
+			base.OnHandleDestroyed(e);
+		}
+
+		/// <summary>A new frame of the tabs' image is drawn.</summary>
+		private void OnImageFrameChanged(object sender, AnimatedImageManager.ImageFrameChangedEventArgs e)
+		{
+			if (e.Image == this.Appearance.Image)
+				this.Invalidate();
+		}
+
 		protected override void OnPaint(PaintEventArgs e)
 		{
 			base.OnPaint(e);
@@ -741,6 +760,15 @@ namespace Infragistics.Win.UltraWinTabControl
 								textBounds.Width -= CloseGlyphWidth;
 							if (this.HasCloseButton(item))
 								DrawCross(e.Graphics, this.GetTabCloseBounds(bounds), fore);
+						}
+						// The tabs' image left of the caption: its current frame (of an animated GIF) through a 32-bit copy, as libgdiplus draws no indexed frame.
+						Image image = this.Appearance.Image as Image;
+						if (image != null && !this.CaptionsTurned)
+						{
+							using (Bitmap frame = new Bitmap(image))
+								e.Graphics.DrawImage(frame, textBounds.X + 3, textBounds.Y + (textBounds.Height - 16) / 2, 16, 16);
+							textBounds.X += 19;
+							textBounds.Width -= 19;
 						}
 						if (this.CaptionsTurned)
 						{

@@ -327,8 +327,10 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			using (Brush brush = back2.IsEmpty || gradient == GradientStyle.None || gradient == GradientStyle.Default
 				? (Brush)new SolidBrush(back) : new LinearGradientBrush(box, back, back2, gradient == GradientStyle.Horizontal ? LinearGradientMode.Horizontal : LinearGradientMode.Vertical))
 				g.FillRectangle(brush, box);
-			if (look == 2)
-				ControlPaint.DrawBorder3D(g, box, selected ? Border3DStyle.Sunken : Border3DStyle.Raised);
+			// Tabs drawn as buttons (state buttons, or a tab button style set) take the tab button style, raised 3D by default.
+			UIElementButtonStyle tabButtonStyle = this.GroupSetting(s => s.TabButtonStyle);
+			if (look == 2 || tabButtonStyle != UIElementButtonStyle.Default)
+				DrawButtonBorder(g, box, tabButtonStyle == UIElementButtonStyle.Default ? UIElementButtonStyle.Button3D : tabButtonStyle, selected);
 			else if (look == 0)
 			{
 				Border3DSide sides = Border3DSide.Left | Border3DSide.Right | (this.AtBottom ? Border3DSide.Bottom : Border3DSide.Top);
@@ -361,8 +363,22 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 				TextRenderer.DrawText(g, tab.TextResolved ?? string.Empty, font ?? this.Font, content, fore.IsEmpty ? SystemColors.ControlText : fore, flags);
 		}
 
-		private static void DrawButton(Graphics g, Rectangle bounds, bool enabled, Action<Graphics, Rectangle, Color> glyph)
+		/// <summary>A button's border in the style (sunken where pressed): 3D, soft, popup (etched), none for the borderless ones, else a plain line.</summary>
+		private static void DrawButtonBorder(Graphics g, Rectangle r, UIElementButtonStyle style, bool pressed)
 		{
+			if (style == UIElementButtonStyle.Default || style == UIElementButtonStyle.FlatBorderless || style == UIElementButtonStyle.PopupBorderless || style == UIElementButtonStyle.Borderless)
+				return;
+			if (style == UIElementButtonStyle.Button3D || style == UIElementButtonStyle.ButtonSoft || style == UIElementButtonStyle.Popup)
+				ControlPaint.DrawBorder3D(g, r, style == UIElementButtonStyle.Button3D ? (pressed ? Border3DStyle.Sunken : Border3DStyle.Raised)
+					: style == UIElementButtonStyle.ButtonSoft ? (pressed ? Border3DStyle.SunkenOuter : Border3DStyle.RaisedInner) : pressed ? Border3DStyle.SunkenOuter : Border3DStyle.Etched);
+			else
+				g.DrawRectangle(pressed ? SystemPens.ControlDarkDark : SystemPens.ControlDark, r.X, r.Y, r.Width - 1, r.Height - 1);
+		}
+
+		/// <summary>A button of the strip (scroll, list, close): its glyph in the group's button style.</summary>
+		private void DrawButton(Graphics g, Rectangle bounds, bool enabled, Action<Graphics, Rectangle, Color> glyph)
+		{
+			DrawButtonBorder(g, bounds, this.GroupSetting(s => s.ButtonStyle), false);
 			glyph(g, bounds, enabled ? SystemColors.ControlText : SystemColors.GrayText);
 		}
 

@@ -43,6 +43,8 @@ namespace Infragistics.Win.UltraWinToolbars
 		{
 			get
 			{
+				if (this.RootTool is ComboBoxTool)
+					return ((ComboBoxTool)this.RootTool).Text;
 				if (this.text != null)
 					return this.text;
 				return this.ValueList != null && this.selectedIndex >= 0 && this.selectedIndex < this.ValueList.ValueListItems.Count
@@ -50,7 +52,9 @@ namespace Infragistics.Win.UltraWinToolbars
 			}
 			set
 			{
-				if (value == this.text)
+				if (this.RootTool is ComboBoxTool)
+					((ComboBoxTool)this.RootTool).Text = value;
+				if (value == this.text || this.RootTool is ComboBoxTool)
 					return;
 				this.text = value;
 				// The chosen item is the one of that text (none where no item has it); the shown combo shows the text.

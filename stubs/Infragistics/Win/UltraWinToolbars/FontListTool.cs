@@ -13,10 +13,12 @@ namespace Infragistics.Win.UltraWinToolbars
 		/// <summary>The chosen font name; a change raises the manager's ToolValueChanged.</summary>
 		public object Value
 		{
-			get { return this.value; }
+			get { return this.RootTool is FontListTool ? ((FontListTool)this.RootTool).Value : this.value; }
 			set
 			{
-				if (Equals(value, this.value))
+				if (this.RootTool is FontListTool)
+					((FontListTool)this.RootTool).Value = value;
+				if (Equals(value, this.value) || this.RootTool is FontListTool)
 					return;
 				this.value = value;
 				if (this.ToolbarsManager != null)

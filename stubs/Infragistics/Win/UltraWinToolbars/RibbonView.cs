@@ -185,7 +185,7 @@ namespace Infragistics.Win.UltraWinToolbars
 			dropDown.BeginInvoke((MethodInvoker)dropDown.Dispose);
 		}
 
-		private static void ReleaseCapture(ToolStripDropDown dropDown)
+		private static void ReleaseCapture(ToolStrip dropDown)
 		{
 			System.Reflection.PropertyInfo keyboardActive = typeof(ToolStrip).GetProperty("KeyboardActive", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
 			if (keyboardActive != null && keyboardActive.CanWrite)
@@ -322,14 +322,15 @@ namespace Infragistics.Win.UltraWinToolbars
 				if (instance.InstanceProps.IsFirstInGroup && tools.Items.Count > 0)
 					tools.Items.Add(new ToolStripSeparator());
 				tools.Items.Add(item);
-				// A pick in a menu or gallery of the dropped-down group closes the group too.
+				// A menu or gallery of the dropped-down group that closes (a pick, a click elsewhere, Escape) closes the group too, once Mono is done
+				// with the close: Escape leaves the group's strip as the keyboard capture, which is let go before the group goes.
 				ToolStripDropDownItem dropDownItem = item as ToolStripDropDownItem;
 				if (closeOnClick != null && dropDownItem != null)
-					dropDownItem.DropDown.Closed += (sender, e) =>
+					dropDownItem.DropDown.Closed += (sender, e) => tools.BeginInvoke((MethodInvoker)(() =>
 					{
-						if (e.CloseReason == ToolStripDropDownCloseReason.ItemClicked || e.CloseReason == ToolStripDropDownCloseReason.CloseCalled)
-							closeOnClick.Close();
-					};
+						ReleaseCapture(tools);
+						closeOnClick.Close();
+					}));
 			}
 			if (!string.IsNullOrEmpty(group.DialogBoxLauncherKey) && this.manager.Tools.Exists(group.DialogBoxLauncherKey))
 			{

@@ -23,6 +23,16 @@ namespace Infragistics.Win.UltraWinToolbars
 		/// <summary>The manager whose tools hold this tool.</summary>
 		public UltraToolbarsManager ToolbarsManager { get; internal set; }
 
+		/// <summary>The manager's tool of this key where this is an instance of it on a toolbar (null for the manager's tool itself): the instance shares its value.</summary>
+		internal ToolBase RootTool
+		{
+			get
+			{
+				ToolBase root = this.ToolbarsManager != null && this.ToolbarsManager.Tools.Exists(this.Key) ? this.ToolbarsManager.Tools[this.Key] : null;
+				return root == this ? null : root;
+			}
+		}
+
 		public SharedProps SharedProps
 		{
 			get { return this.sharedProps; }

@@ -121,6 +121,11 @@ namespace Infragistics.Win.UltraWinToolbars
 						closeFirst.Close();
 					manager.ClickTool(tool);
 				};
+				// The control a popup control container drops down shows only there.
+				PopupControlContainerTool container = tool as PopupControlContainerTool;
+				Control popup = container == null || container.IsOpen ? null : container.Control ?? manager.FindControl(container.ControlName);
+				if (popup != null)
+					popup.Visible = false;
 			}
 			item.Enabled = tool.SharedProps.Enabled;
 			item.ToolTipText = tool.SharedProps.ToolTipText ?? tool.SharedProps.ToolTipTitle;
@@ -219,7 +224,8 @@ namespace Infragistics.Win.UltraWinToolbars
 				? gallery.GroupFilters[gallery.SelectedGroupFilterKey] : null;
 			if (gallery.GroupFilters.Count > 0)
 			{
-				// A filter picked with the mouse leaves the gallery open (the menu's Closing is cancelled) and shows its items.
+				// A filter picked with the mouse leaves the gallery open (the menu's Closing is cancelled) and shows its items; shown again, the gallery
+				// still closes on a click elsewhere or Escape (Mono's menu tracking ends with the pick).
 				ToolStripMenuItem filters = new ToolStripMenuItem(filter != null ? filter.Text ?? filter.Key : "Filter");
 				bool keepOpen = false;
 				ToolStripDropDownClosingEventHandler closing = null;
@@ -241,7 +247,7 @@ namespace Infragistics.Win.UltraWinToolbars
 					{
 						gallery.SelectedGroupFilterKey = key;
 						menu.Closing -= closing;
-						menu.BeginInvoke((MethodInvoker)(() => FillGallery(manager, gallery, menu)));
+						menu.BeginInvoke((MethodInvoker)(() => { FillGallery(manager, gallery, menu); menu.Show(menu.Location); }));
 					};
 					filters.DropDownItems.Add(choice);
 				}

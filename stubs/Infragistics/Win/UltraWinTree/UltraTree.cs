@@ -1052,10 +1052,10 @@ namespace Infragistics.Win.UltraWinTree
 			return this.ViewStyle == ViewStyle.Default && columnSet != null && node.BandName != null && columnSet.Key == node.BandName && this.ColumnSettings.ColumnSets.Contains(columnSet) ? columnSet : null;
 		}
 
-		/// <summary>Whether the view shows the cells side by side without captions (the Outlook Express and Grid views).</summary>
+		/// <summary>Whether the view shows the cells side by side without captions (the Outlook Express, Grid and cross-tab views).</summary>
 		private bool IsColumnView
 		{
-			get { return this.ViewStyle == ViewStyle.OutlookExpress || this.ViewStyle == ViewStyle.Grid; }
+			get { return this.ViewStyle == ViewStyle.OutlookExpress || this.ViewStyle == ViewStyle.Grid || this.ViewStyle == ViewStyle.CrossTabView; }
 		}
 
 		/// <summary>A column of a bound list field that holds a list (a child band): it shows no cell.</summary>
@@ -1140,7 +1140,7 @@ namespace Infragistics.Win.UltraWinTree
 				places.Add(place);
 				total += place.LabelWidth + place.CellWidth + CellGap;
 			}
-			if (this.IsColumnView && this.ColumnSettings.AutoFitColumns == AutoFitColumns.ResizeAllColumns && total > 0 && available > places.Count * (CellGap + 8))
+			if (this.IsColumnView && (this.ColumnSettings.AutoFitColumns == AutoFitColumns.ResizeAllColumns || this.ColumnSettings.AutoFitColumns == AutoFitColumns.All) && total > 0 && available > places.Count * (CellGap + 8))
 			{
 				int room = available - places.Count * CellGap, given = 0;
 				for (int i = 0; i < places.Count; i++)
@@ -2295,8 +2295,14 @@ namespace Infragistics.Win.UltraWinTree
 						return;
 					}
 					// The clicked node is active before its selection is announced, so AfterSelect handlers read it as ActiveNode.
+					UltraTreeNode anchor = this.activeNode;
 					this.ActiveNode = node;
-					if (this.ResolveSetting(node, o => o.SelectionType, SelectType.Default) != SelectType.None)
+					SelectType selectType = this.ResolveSetting(node, o => o.SelectionType, SelectType.Default);
+					bool extended = selectType == SelectType.Extended || selectType == SelectType.ExtendedAutoDrag;
+					if (extended && (ModifierKeys & (Keys.Control | Keys.Shift)) != 0)
+						this.ExtendSelection(anchor, node, (ModifierKeys & Keys.Shift) != 0);
+					// A press on a node of an extended selection keeps the selection, so that its nodes can be dragged together.
+					else if (selectType != SelectType.None && !(extended && node.Selected))
 						node.Selected = true;
 					this.dragNode = node;
 					this.dragStart = e.Location;
@@ -2350,8 +2356,36 @@ namespace Infragistics.Win.UltraWinTree
 
 		private Rectangle horizontalBarRect;
 
+		/// <summary>Control adds the node to the selection or takes it out; Shift selects the shown nodes from the anchor to it.</summary>
+		private void ExtendSelection(UltraTreeNode anchor, UltraTreeNode node, bool shift)
+		{
+			List<UltraTreeNode> shown = this.VisibleNodeList();
+			int from = anchor == null ? -1 : shown.IndexOf(anchor), to = shown.IndexOf(node);
+			if (!shift)
+			{
+				if (node.Selected)
+					this.SelectedNodes.Remove(node);
+				else
+					this.SelectedNodes.Add(node);
+			}
+			else
+			{
+				this.SelectedNodes.Clear();
+				for (int i = Math.Min(from < 0 ? to : from, to); i <= Math.Max(from, to); i++)
+					this.SelectedNodes.Add(shown[i]);
+			}
+			this.Invalidate();
+			this.OnAfterSelect(new SelectEventArgs((SelectedNodesCollection)this.SelectedNodes.Clone()));
+		}
+
 		protected override void OnMouseUp(MouseEventArgs e)
 		{
+			// A press on a node of a selection that started no drag leaves that node selected alone.
+			if (this.dragNode != null && this.dragNode.Selected && this.SelectedNodes.Count > 1 && (ModifierKeys & (Keys.Control | Keys.Shift)) == 0)
+			{
+				this.SelectedNodes.Clear();
+				this.dragNode.Selected = true;
+			}
 			this.dragNode = null;
 			this.thumbDrag = -1;
 			this.horizontalThumbDrag = -1;

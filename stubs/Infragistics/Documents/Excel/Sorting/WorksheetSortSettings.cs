@@ -48,7 +48,8 @@ namespace Infragistics.Documents.Excel.Sorting
 					values[i] = this.CellAt(rows, line, i).Value;
 				lines.Add(values);
 			}
-			System.StringComparison comparison = this.CaseSensitive ? System.StringComparison.Ordinal : System.StringComparison.OrdinalIgnoreCase;
+			// A case-sensitive sort is still alphabetical (the culture's order, which tells case apart).
+			System.StringComparison comparison = this.CaseSensitive ? System.StringComparison.CurrentCulture : System.StringComparison.OrdinalIgnoreCase;
 			// OrderBy is stable: lines that compare equal keep their order.
 			System.Collections.Generic.List<object[]> sorted = System.Linq.Enumerable.ToList(System.Linq.Enumerable.OrderBy(lines, l => l, System.Collections.Generic.Comparer<object[]>.Create((a, b) =>
 			{

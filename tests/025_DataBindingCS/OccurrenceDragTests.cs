@@ -1,0 +1,70 @@
+using System;
+using System.Drawing;
+using System.Linq;
+using System.Reflection;
+using System.Windows.Forms;
+using DataBinding_CS;
+using Infragistics.Win.UltraWinSchedule;
+using Xunit;
+
+namespace DataBindingCS.Tests
+{
+    public class OccurrenceDragTests : IDisposable
+    {
+        private readonly Form1 form = new Form1();
+
+        public OccurrenceDragTests()
+        {
+            this.form.Show();
+            Application.DoEvents();
+        }
+
+        public void Dispose()
+        {
+            this.form.Close();
+        }
+
+        private UltraDayView DayView
+        {
+            get { return (UltraDayView)typeof(Form1).GetField("ultraDayView1", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(this.form); }
+        }
+
+        private void Mouse(string handler, MouseButtons button, Point point)
+        {
+            typeof(Control).GetMethod(handler, BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.DayView, new object[] { new MouseEventArgs(button, 1, point.X, point.Y, 0) });
+        }
+
+        [Fact]
+        public void AnOccurrenceDraggedTwoHours_StaysThereAsAChangedOccurrence()
+        {
+            UltraCalendarInfo calendar = this.DayView.CalendarInfo;
+            Appointment series = calendar.Appointments[0];
+            Func<Appointment> occurrence = () => ((System.Collections.Generic.List<Appointment>)typeof(UltraCalendarInfo).GetMethod("GetShownAppointments", BindingFlags.Instance | BindingFlags.NonPublic)
+                .Invoke(calendar, new object[] { series.StartDateTime.Date.AddDays(2), series.StartDateTime.Date.AddDays(3) })).Single(a => a.RecurringAppointmentRoot == series);
+            Appointment dragged = occurrence();
+            DateTime start = dragged.StartDateTime;
+            calendar.SelectedDateRanges.Clear();
+            calendar.SelectedDateRanges.Add(start.Date);
+            // Two hours down, or up for an occurrence late in the day (the data's times follow the clock).
+            int hours = start.Hour < 12 ? 2 : -2;
+            this.DayView.EnsureTimeSlotVisible(hours > 0 ? start : start.AddHours(hours), true);
+            Rectangle box = (Rectangle)typeof(ControlWithActivityBase).GetMethod("AppointmentBounds", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.DayView, new object[] { dragged });
+            Point from = new Point(box.Left + box.Width / 2, box.Top + 2), to = new Point(from.X, from.Y + hours * 2 * 18);
+            this.Mouse("OnMouseDown", MouseButtons.Left, from);
+            this.Mouse("OnMouseMove", MouseButtons.Left, to);
+            this.DayView.Refresh();
+            this.Mouse("OnMouseUp", MouseButtons.Left, to);
+
+            Assert.Same(dragged, occurrence());
+            Assert.Equal(start.AddHours(hours), occurrence().StartDateTime);
+        }
+
+        [Fact]
+        public void AShorterView_SetsItsSlotScrollBarAtOnce()
+        {
+            this.form.Height -= 150;
+            ScrollBar bar = this.DayView.Controls.OfType<VScrollBar>().Single(b => b.Visible);
+            Assert.Equal(this.DayView.ClientSize.Height, bar.Bottom);
+        }
+    }
+}
