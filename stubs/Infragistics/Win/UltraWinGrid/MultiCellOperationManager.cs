@@ -81,7 +81,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (cells.Count == 0 || string.IsNullOrEmpty(text))
 				return false;
 			UltraGridCell start = cells[0];
-			List<UltraGridColumn> columns = start.Row.Band.Columns.Cast<UltraGridColumn>().Where(c => !c.Hidden).OrderBy(c => c.Header.VisiblePosition).ThenBy(c => c.Index).ToList();
+			List<UltraGridColumn> columns = UltraGridCardArea.ShownColumns(start.Row.Band);
 			int firstColumn = columns.IndexOf(start.Column);
 			List<KeyValuePair<UltraGridCell, object>> values = new List<KeyValuePair<UltraGridCell, object>>();
 			string[][] block = text.TrimEnd('\r', '\n').Split(new[] { "\r\n", "\n" }, StringSplitOptions.None).Select(l => l.Split('\t')).ToArray();

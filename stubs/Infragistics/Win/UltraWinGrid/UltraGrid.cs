@@ -256,7 +256,7 @@ namespace Infragistics.Win.UltraWinGrid
 			else if (cell != null)
 			{
 				// The next or previous cell is that of the shown columns in their shown order.
-				List<UltraGridColumn> columns = cell.Row.Band.Columns.Cast<UltraGridColumn>().Where(c => !c.Hidden).OrderBy(c => c.Header.VisiblePosition).ThenBy(c => c.Index).ToList();
+				List<UltraGridColumn> columns = UltraGridCardArea.ShownColumns(cell.Row.Band);
 				int column = columns.IndexOf(cell.Column);
 				int lastColumn = columns.Count - 1;
 				UltraGridRow next = cell.Row.GetSibling(SiblingRow.Next);
@@ -1118,7 +1118,6 @@ namespace Infragistics.Win.UltraWinGrid
 			lines.AddRange(rows.SummaryValues.GetLines(false));
 		}
 
-		/// <summary>The bounds of the band's shown multiline (CellMultiLine) cells where its (else the layout's) RowSizing sizes rows to their content; none otherwise.</summary>
 		/// <summary>The lines a caption takes: as high as its turned text (TextOrientationResolved), else wrapped in the width where wrap, else one.</summary>
 		private int CaptionLines(HeaderBase header, int width, bool wrap)
 		{
@@ -1150,6 +1149,7 @@ namespace Infragistics.Win.UltraWinGrid
 			graphics.Restore(state);
 		}
 
+		/// <summary>The bounds of the band's shown multiline (CellMultiLine) cells where its (else the layout's) RowSizing sizes rows to their content; none otherwise.</summary>
 		private List<KeyValuePair<UltraGridColumn, Rectangle>> AutoSizedMultiLineCells(UltraGridBand band)
 		{
 			RowSizing sizing = band.Override.RowSizing != RowSizing.Default ? band.Override.RowSizing : this.displayLayout.Override.RowSizing;
@@ -2775,7 +2775,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private void SelectCellRange(UltraGridCell anchor, UltraGridCell cell)
 		{
 			List<UltraGridRow> rows = this.GetShownRowBounds().Select(r => r.Key).Where(r => r.Band == cell.Band).ToList();
-			List<UltraGridColumn> columns = cell.Band.Columns.Cast<UltraGridColumn>().Where(c => !c.Hidden).OrderBy(c => c.Header.VisiblePosition).ThenBy(c => c.Index).ToList();
+			List<UltraGridColumn> columns = UltraGridCardArea.ShownColumns(cell.Band);
 			int r1 = rows.IndexOf(anchor.Row), r2 = rows.IndexOf(cell.Row), c1 = columns.IndexOf(anchor.Column), c2 = columns.IndexOf(cell.Column);
 			if (r1 < 0 || r2 < 0 || c1 < 0 || c2 < 0)
 				return;
@@ -2859,7 +2859,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private void DeleteSelectedRows()
 		{
 			List<UltraGridRow> rows = this.selected.Rows.Count > 0 ? this.selected.Rows.Cast<UltraGridRow>().ToList() : new List<UltraGridRow> { this.ActiveRow };
-			rows.RemoveAll(r => r.ListObject == null || (this.BandOverride(r.Band).AllowDelete != DefaultableBoolean.Default ? this.BandOverride(r.Band).AllowDelete : this.displayLayout.Override.AllowDelete) == DefaultableBoolean.False);
+			rows.RemoveAll(r => r.ListObject == null || (r.Band.Override.AllowDelete != DefaultableBoolean.Default ? r.Band.Override.AllowDelete : this.displayLayout.Override.AllowDelete) == DefaultableBoolean.False);
 			if (rows.Count == 0 || MessageBox.Show(this.FindForm(), string.Format("Delete the {0} selected row(s)?", rows.Count), "Delete Rows", MessageBoxButtons.YesNo, MessageBoxIcon.Question) != DialogResult.Yes)
 				return;
 			this.selected.Rows.Reset();

@@ -53,11 +53,12 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 				RowsCollection rows = this.Grid == null ? null : this.Grid.Rows;
 				int count = rows == null ? 0 : rows.Count;
-				List<UltraGridColumn> columns = rows == null ? new List<UltraGridColumn>() : rows.Band.Columns.Cast<UltraGridColumn>().Where(c => !c.Hidden).OrderBy(c => c.Header.VisiblePosition).ThenBy(c => c.Index).ToList();
-				float scale = System.Math.Min(1f, bounds.Width / (float)System.Math.Max(1, columns.Sum(c => c.Width)));
+				List<UltraGridColumn> columns = rows == null ? new List<UltraGridColumn>() : UltraGridCardArea.ShownColumns(rows.Band);
+				int width = columns.Sum(c => c.Width);
+				float scale = System.Math.Min(1f, bounds.Width / (float)System.Math.Max(1, width));
 				DrawLine(e.Graphics, font, columns, c => c.Header.Caption, bounds.Left, y, scale);
 				y += font.Height;
-				e.Graphics.DrawLine(System.Drawing.Pens.Black, bounds.Left, y, bounds.Left + columns.Sum(c => c.Width) * scale, y);
+				e.Graphics.DrawLine(System.Drawing.Pens.Black, bounds.Left, y, bounds.Left + width * scale, y);
 				while (this.nextRow < count && y + font.Height <= bounds.Bottom)
 				{
 					UltraGridRow row = rows[this.nextRow++];

@@ -43,8 +43,9 @@ namespace Infragistics.Win.UltraWinToolbars
 		{
 			get
 			{
-				if (this.RootTool is ComboBoxTool)
-					return ((ComboBoxTool)this.RootTool).Text;
+				ComboBoxTool root = this.RootTool as ComboBoxTool;
+				if (root != null)
+					return root.Text;
 				if (this.text != null)
 					return this.text;
 				return this.ValueList != null && this.selectedIndex >= 0 && this.selectedIndex < this.ValueList.ValueListItems.Count
@@ -52,9 +53,10 @@ namespace Infragistics.Win.UltraWinToolbars
 			}
 			set
 			{
-				if (this.RootTool is ComboBoxTool)
-					((ComboBoxTool)this.RootTool).Text = value;
-				if (value == this.text || this.RootTool is ComboBoxTool)
+				ComboBoxTool root = this.RootTool as ComboBoxTool;
+				if (root != null)
+					root.Text = value;
+				if (root != null || value == this.text)
 					return;
 				this.text = value;
 				// The chosen item is the one of that text (none where no item has it); the shown combo shows the text.

@@ -13,12 +13,13 @@ namespace Infragistics.Win.UltraWinToolbars
 		/// <summary>The chosen font name; a change raises the manager's ToolValueChanged.</summary>
 		public object Value
 		{
-			get { return this.RootTool is FontListTool ? ((FontListTool)this.RootTool).Value : this.value; }
+			get { FontListTool root = this.RootTool as FontListTool; return root != null ? root.Value : this.value; }
 			set
 			{
-				if (this.RootTool is FontListTool)
-					((FontListTool)this.RootTool).Value = value;
-				if (Equals(value, this.value) || this.RootTool is FontListTool)
+				FontListTool root = this.RootTool as FontListTool;
+				if (root != null)
+					root.Value = value;
+				if (root != null || Equals(value, this.value))
 					return;
 				this.value = value;
 				if (this.ToolbarsManager != null)
