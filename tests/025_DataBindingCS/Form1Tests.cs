@@ -70,6 +70,16 @@ namespace DataBindingCS.Tests
             return text;
         }
 
+        /// <summary>Gives the row the times one cell at a time, the end first where the start moves past the row's end, so that no
+        /// step leaves the row ending before it starts (its old times follow the clock).</summary>
+        private static void SetTimes(UltraGridRow row, DateTime start, DateTime end)
+        {
+            bool endFirst = start > (DateTime)row.Cells["EndDateTime"].Value;
+            row.Cells[endFirst ? "EndDateTime" : "StartDateTime"].Value = endFirst ? end : start;
+            row.Cells[endFirst ? "StartDateTime" : "EndDateTime"].Value = endFirst ? start : end;
+            row.Update();
+        }
+
         [Fact]
         public void Load_BindsTheCalendarAndTheGridsToTheScheduleData()
         {
@@ -259,9 +269,7 @@ namespace DataBindingCS.Tests
             typeof(UltraCalendarInfo).GetMethod("DisplayAppointmentRecurrenceDialog", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.Calendar, new object[] { series });
             DateTime day = series.StartDateTime.Date;
             UltraGridRow row = this.Appointments.Rows[0];
-            row.Cells["StartDateTime"].Value = day.AddHours(14);
-            row.Cells["EndDateTime"].Value = day.AddHours(15);
-            row.Update();
+            SetTimes(row, day.AddHours(14), day.AddHours(15));
 
             System.Collections.Generic.List<Appointment> shown = (System.Collections.Generic.List<Appointment>)typeof(UltraCalendarInfo).GetMethod("GetShownAppointments", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.Calendar, new object[] { day, day.AddDays(10) });
             Appointment[] occurrences = shown.Where(a => a.RecurringAppointmentRoot != null && a.RecurringAppointmentRoot.BindingListIndex == 0).ToArray();
@@ -277,9 +285,7 @@ namespace DataBindingCS.Tests
             UltraGridRow row = this.Appointments.Rows[20];
             this.Appointments.ActiveRow = row;
             DateTime day = ((DateTime)row.Cells["StartDateTime"].Value).Date;
-            row.Cells["StartDateTime"].Value = day.AddHours(8);
-            row.Cells["EndDateTime"].Value = day.AddHours(11);
-            row.Update();
+            SetTimes(row, day.AddHours(8), day.AddHours(11));
             this.Calendar.SelectedAppointments.Clear();
             dayView.EnsureTimeSlotVisible(day.AddHours(23), true);
             dayView.EnsureTimeSlotVisible(day.AddHours(9), true);

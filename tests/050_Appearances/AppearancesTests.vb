@@ -102,9 +102,11 @@ Public Class MainTests
 
     ''' <summary>A point inside the day cell in the given row and column of the month grid, on the given line of the cell.</summary>
     Private Function CellPoint(row As Integer, column As Integer, Optional line As Integer = 0) As Point
-        Dim width = Calendar.ClientSize.Width \ 7
+        ' The week headers stand left of the days.
+        Dim left = Enumerable.Range(0, Calendar.ClientSize.Width).First(Function(x) Calendar.GetDayFromPoint(x, 30) IsNot Nothing)
+        Dim width = (Calendar.ClientSize.Width - left) \ 7
         Dim height = (Calendar.ClientSize.Height - 20) \ 6
-        Return New Point(column * width + 10, 20 + row * height + line * 16 + 8)
+        Return New Point(left + column * width + 10, 20 + row * height + line * 16 + 8)
     End Function
 
     Private Function DateAt(row As Integer, column As Integer) As Date

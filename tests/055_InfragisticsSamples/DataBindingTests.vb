@@ -33,6 +33,9 @@ Public Class DataBindingTests
                 Dim time = Function(r As UltraGridRow) CDate(r.Cells("StartDateTime").Value).TimeOfDay
                 ' The data's times follow the clock: take the appointment farthest in the day from the view's first slot.
                 Dim row = appointments.Rows.Cast(Of UltraGridRow)().Where(Function(r) r.Cells("Recurrence").Value Is DBNull.Value).OrderByDescending(Function(r) (time(r) - before).Duration()).First()
+                ' Showing the time half a day from the row's puts the row out of view whatever the clock.
+                dayView.EnsureTimeSlotVisible(Date.Today.Add(time(row)).AddHours(12), True)
+                before = If(dayView.FirstVisibleTimeSlot IsNot Nothing, dayView.FirstVisibleTimeSlot.StartTime.TimeOfDay, TimeSpan.FromHours(7))
                 appointments.ActiveRow = row
                 Dim top = dayView.FirstVisibleTimeSlot.StartTime.TimeOfDay
                 Assert.InRange(time(row) - top, TimeSpan.Zero, (time(row) - before).Duration() - TimeSpan.FromMinutes(1))

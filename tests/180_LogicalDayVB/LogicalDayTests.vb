@@ -166,8 +166,10 @@ Public Class LogicalDayTests
     <Fact>
     Public Sub TimerTick_ShowsTheCurrentTime()
         Run(Sub(form)
+                ' The minute may turn during the tick: the panel shows the time before or after it.
+                Dim before = DateTime.Now.ToString("t")
                 Raise(form, "OnTimerTick", form.tmrCurrentTime, EventArgs.Empty)
-                Assert.Equal(DateTime.Now.ToString("t"), form.sbPanelCurrentDate.Text)
+                Assert.Contains(form.sbPanelCurrentDate.Text, {before, DateTime.Now.ToString("t")})
             End Sub)
     End Sub
 

@@ -200,7 +200,8 @@ public class GanttViewTests
 				int middle = bar.Top + bar.Height / 2;
 				Assert.Equal(Color.Black.ToArgb(), drawn.GetPixel(bar.Left + 2, middle).ToArgb());
 				Assert.Equal(Color.CornflowerBlue.ToArgb(), drawn.GetPixel(bar.Right - 3, middle).ToArgb());
-				Assert.Equal(Color.White.ToArgb(), drawn.GetPixel(bar.Right + 10, middle).ToArgb());
+				// Past the bar is the chart's background, as above the bar (shaded where that day is a weekend: the tasks start today).
+				Assert.Equal(drawn.GetPixel(bar.Right + 10, bar.Top - 2).ToArgb(), drawn.GetPixel(bar.Right + 10, middle).ToArgb());
 			}
 		});
 	}

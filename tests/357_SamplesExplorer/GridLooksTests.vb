@@ -113,7 +113,9 @@ Public Class GridLooksTests
             Dim g As UltraGrid = Open52Tab("buttonStyleProperty")
             Dim button As Rectangle = g.Rows(1).Cells("fname").GetUIElement(Nothing, Nothing).Rect
             Dim face As New Point(button.X + 4, button.Y + 4)
-            Assert.Equal(SystemColors.Control.ToArgb(), Picture(g).GetPixel(face.X, face.Y).ToArgb())
+            ' Mono draws the system button's face dithered, every second pixel in the control colour.
+            Dim drawn As Bitmap = Picture(g)
+            Assert.Contains(SystemColors.Control.ToArgb(), {drawn.GetPixel(face.X, face.Y).ToArgb(), drawn.GetPixel(face.X + 1, face.Y).ToArgb()})
             Pick("cmbButtonStyleProperty_Styles", "FlatBorderless")
             Assert.NotEqual(SystemColors.Control.ToArgb(), Picture(g).GetPixel(face.X, face.Y).ToArgb())
             Open52Tab("headerAndRowSelectorStyles")

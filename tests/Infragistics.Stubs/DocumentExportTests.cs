@@ -122,7 +122,10 @@ namespace Infragistics.Stubs.Tests
 			foreach (UltraGridColumn column in grid.DisplayLayout.Bands[0].Columns)
 				column.Width = 600;
 			using (UltraGridDocumentExporter exporter = new UltraGridDocumentExporter())
+			{
+				exporter.AutoSize = Infragistics.Win.UltraWinGrid.DocumentExport.AutoSize.SizeRowsToContent;
 				exporter.Export(grid, this.path, GridExportFileFormat.PDF);
+			}
 
 			using (PdfDocument document = PdfReader.Open(this.path, PdfDocumentOpenMode.Import))
 			{

@@ -130,7 +130,10 @@ namespace Infragistics.Stubs.Tests
 			foreach (UltraGridColumn column in grid.DisplayLayout.Bands[0].Columns)
 				column.Width = 1200;
 			using (UltraGridWordWriter writer = new UltraGridWordWriter())
+			{
+				writer.AutoSize = Infragistics.Win.UltraWinGrid.WordWriter.AutoSize.SizeRowsToContent;
 				writer.Export(grid, this.path);
+			}
 
 			int twips = this.ReadBody().Descendants<W.GridColumn>().Sum(c => int.Parse(c.Width.Value));
 			Assert.InRange(twips, 22 * 1440 - 4, 22 * 1440);

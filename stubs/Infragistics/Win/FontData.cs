@@ -14,7 +14,14 @@ namespace Infragistics.Win
 
 		/// <summary>The appearance these settings belong to, if any.</summary>
 		internal AppearanceBase Owner;
-		public float SizeInPoints { get; set; }
+		private float sizeInPoints;
+
+		/// <summary>The font's size; a change draws the owning appearance's control again.</summary>
+		public float SizeInPoints
+		{
+			get { return this.sizeInPoints; }
+			set { if (this.sizeInPoints == value) return; this.sizeInPoints = value; if (this.Owner != null) this.Owner.OnChanged(); }
+		}
 		public string BoldAsString { get; set; }
 		public string ItalicAsString { get; set; }
 		public string StrikeoutAsString { get; set; }

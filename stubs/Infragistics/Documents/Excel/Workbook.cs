@@ -30,6 +30,12 @@ namespace Infragistics.Documents.Excel
 					Worksheet worksheet = workbook.Worksheets.Add(sheet.Name);
 					foreach (ClosedXML.Excel.IXLCell cell in sheet.CellsUsed())
 						worksheet.Rows[cell.Address.RowNumber - 1].Cells[cell.Address.ColumnNumber - 1].Value = FromCellValue(cell.Value);
+					// A default column width and row heights of its own, as Save writes them (characters, points).
+					if (sheet.ColumnWidth != xl.ColumnWidth)
+						worksheet.DefaultColumnWidth = Math.Round(sheet.ColumnWidth * 256);
+					foreach (ClosedXML.Excel.IXLRow xlRow in sheet.Rows())
+						if (xlRow.Height != sheet.RowHeight)
+							worksheet.Rows[xlRow.RowNumber() - 1].Height = (int)Math.Round(xlRow.Height * 20);
 					foreach (ClosedXML.Excel.IXLTable xlTable in sheet.Tables)
 					{
 						WorksheetTable table = new WorksheetTable { Worksheet = worksheet, Name = xlTable.Name };

@@ -48,15 +48,21 @@ namespace Infragistics.Win.Misc
 
 		private GroupBoxHeaderPosition headerPosition;
 
-		/// <summary>Where the header is; a collapsed box collapses again toward the new place.</summary>
+		/// <summary>Where the header is; a collapsed box collapses again toward the new place (from a header at the right, keeping its right edge).</summary>
 		public GroupBoxHeaderPosition HeaderPosition
 		{
 			get { return this.headerPosition; }
 			set
 			{
+				bool fromRight = this.HeaderAtRight;
+				int right = this.Right;
 				this.headerPosition = value;
 				if (!this.expanded)
+				{
 					this.ResizeToExpandedState();
+					if (fromRight && this.Dock == DockStyle.None)
+						this.Left = right - this.Width;
+				}
 				this.PerformLayout();
 				this.Invalidate();
 			}

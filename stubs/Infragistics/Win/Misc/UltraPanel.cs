@@ -78,7 +78,37 @@ namespace Infragistics.Win.Misc
                     base.AutoScroll = value;
             }
         }
-        public new UIElementBorderStyle BorderStyle { get; set; }
+        private UIElementBorderStyle borderStyle;
+
+        /// <summary>The border drawn round the client area, which it leaves room for.</summary>
+        public new UIElementBorderStyle BorderStyle
+        {
+            get { return this.borderStyle; }
+            set
+            {
+                this.borderStyle = value;
+                this.OnSizeChanged(System.EventArgs.Empty);
+                this.PerformLayout();
+                this.Invalidate();
+            }
+        }
+
+        /// <summary>Inside the border.</summary>
+        public override System.Drawing.Rectangle DisplayRectangle
+        {
+            get
+            {
+                System.Drawing.Rectangle r = base.DisplayRectangle;
+                r.Inflate(-AppearancePainting.BorderWidth(this.borderStyle), -AppearancePainting.BorderWidth(this.borderStyle));
+                return r;
+            }
+        }
+
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            base.OnPaint(e);
+            AppearancePainting.DrawBorder(e.Graphics, this.ClientRectangle, this.borderStyle, System.Drawing.Color.Empty);
+        }
         public bool UseAppStyling { get; set; } = true;
         public DefaultableBoolean UseOsThemes { get; set; }
         private Infragistics.Win.UltraWinScrollBar.ScrollBarLook scrollBarLook;

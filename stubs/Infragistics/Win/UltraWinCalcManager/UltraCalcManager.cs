@@ -195,7 +195,7 @@ namespace Infragistics.Win.UltraWinCalcManager
 
 		/// <summary>
 		/// Replaces the column references of a grid formula: [Key] is the cell of the row (at index), [Key(-1)] of
-		/// the row that many rows above or below (#REF! past either end, which IsError detects), [Key(*)] all the
+		/// the row that many rows above or below (#REF! past either end, which IsError detects, and for a key of no column), [Key(*)] all the
 		/// rows' cells; with no row (index -1, a summary) [Key] is all the rows' cells, as a list of numbers for
 		/// functions such as sum, average, max and min. An empty cell is 0; a cell holding no number leaves resolved false.
 		/// </summary>
@@ -212,7 +212,10 @@ namespace Infragistics.Win.UltraWinCalcManager
 					key = relative.Groups[1].Value;
 					offset = relative.Groups[2].Value;
 				}
-				if (!band.Columns.Exists(key) || (index < 0 && offset != null && offset != "*"))
+				// A reference to no column of the band is a reference error.
+				if (!band.Columns.Exists(key))
+					return "#REF!";
+				if (index < 0 && offset != null && offset != "*")
 				{
 					all = false;
 					return "0";

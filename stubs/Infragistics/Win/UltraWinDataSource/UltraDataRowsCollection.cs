@@ -134,6 +134,17 @@ namespace Infragistics.Win.UltraWinDataSource
 				this.listChanged(this, new ListChangedEventArgs(ListChangedType.Reset, -1));
 		}
 
+		/// <summary>Removes the row (a bound grid's Delete) unless the data source's RowDeleting handler cancels; bound lists are told of it.</summary>
+		internal void Remove(UltraDataRow row)
+		{
+			int index = this.IndexOf(row);
+			if (index < 0 || this.Band.DataSource.OnRowDeleting(row).Cancel)
+				return;
+			this.rows.RemoveAt(index);
+			if (this.listChanged != null)
+				this.listChanged(this, new ListChangedEventArgs(ListChangedType.ItemDeleted, index));
+		}
+
 		/// <summary>Removes all rows; bound lists get a reset.</summary>
 		public void Clear()
 		{

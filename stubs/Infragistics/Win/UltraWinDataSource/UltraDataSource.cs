@@ -39,6 +39,14 @@ namespace Infragistics.Win.UltraWinDataSource
 			return e;
 		}
 		public event System.EventHandler<RowDeletingEventArgs> RowDeleting;
+
+		internal RowDeletingEventArgs OnRowDeleting(UltraDataRow row)
+		{
+			RowDeletingEventArgs e = new RowDeletingEventArgs { Row = row };
+			if (this.RowDeleting != null)
+				this.RowDeleting(this, e);
+			return e;
+		}
 		public event System.EventHandler<CellDataUpdatingEventArgs> CellDataUpdating;
 
 		/// <summary>Raises CellDataUpdating for a value a bound control writes to a cell.</summary>

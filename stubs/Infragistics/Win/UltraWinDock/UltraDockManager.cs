@@ -441,8 +441,9 @@ namespace Infragistics.Win.UltraWinDock
 					return;
 				if (window.Parent != control)
 					control.Controls.Add(window);
-				window.Bounds = rect;
+				// Shown before it is sized: under Mono a list view sized while hidden (unpinned) keeps its column headers unmapped until sized when shown.
 				window.Visible = true;
+				window.Bounds = rect;
 				window.Invalidate();
 				return;
 			}

@@ -185,14 +185,15 @@ namespace Infragistics.Win.UltraWinGrid
 				UltraGridBand band = this.Band;
 				if (list == null || band.SortedColumns.Count == 0 || this.grid == null || this.grid.SortsExternally(band) || this.GroupSource != null)
 					return list;
-				string key = band.SortedColumns.Version + "/" + this.grid.ListVersion + "/" + list.Count;
+				// The group-by columns sort by their GroupByMode's values, so the order is kept for their modes too.
+				List<UltraGridColumn> groupBy = UltraGridGroupByRow.GroupByColumns(this);
+				string key = band.SortedColumns.Version + "/" + this.grid.ListVersion + "/" + list.Count + "/" + string.Join(",", groupBy.Select(c => c.GroupByMode));
 				if (this.sortedItems != null && key == this.sortedKey)
 					return this.sortedItems;
 				List<object> items = new List<object>();
 				foreach (object item in list)
 					items.Add(item);
 				IOrderedEnumerable<object> ordered = null;
-				List<UltraGridColumn> groupBy = UltraGridGroupByRow.GroupByColumns(this);
 				foreach (UltraGridColumn column in band.SortedColumns)
 				{
 					UltraGridColumn sortColumn = column;
@@ -253,8 +254,8 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			if (this.GroupRows != null)
 				return new RowEnumerator(new List<UltraGridRow>(this.GroupRows).GetEnumerator());
-			List<UltraGridRow> current = new List<UltraGridRow>();
 			IList list = this.SortedList;
+			List<UltraGridRow> current = new List<UltraGridRow>(list == null ? 0 : list.Count);
 			if (list != null)
 				foreach (object listObject in list)
 					current.Add(this.GetRow(listObject));

@@ -3,9 +3,9 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public enum SelectType
 	{
+		Default,
 		None,
 		Single,
-		Default,
 		Extended
 	}
 }

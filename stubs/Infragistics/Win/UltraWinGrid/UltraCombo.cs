@@ -68,7 +68,11 @@ namespace Infragistics.Win.UltraWinGrid
 			list.Font = under.Font;
 			int more = Math.Max(0, System.Linq.Enumerable.Count(list.Rows, r => !r.HiddenResolved) - (maxItems > 0 ? maxItems : 8));
 			System.Drawing.Point at = form.PointToClient(under.PointToScreen(new System.Drawing.Point(0, under.Height)));
-			list.Bounds = new System.Drawing.Rectangle(at.X, at.Y, Math.Max(under.Width, width), list.ContentHeight - more * list.LineHeight + 2);
+			int height = list.ContentHeight - more * list.LineHeight + 2;
+			// Where the form has no room below for the list, it opens above (where there is room there).
+			if (at.Y + height > form.ClientSize.Height && at.Y - under.Height - height >= 0)
+				at.Y -= under.Height + height;
+			list.Bounds = new System.Drawing.Rectangle(at.X, at.Y, Math.Max(under.Width, width), height);
 			list.ActiveRow = active;
 			list.Visible = list.Rows.Count > 0;
 			list.BringToFront();

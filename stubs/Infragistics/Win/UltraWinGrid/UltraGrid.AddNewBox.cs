@@ -48,6 +48,8 @@ namespace Infragistics.Win.UltraWinGrid
 
 		private static string AddNewButtonText(UltraGridBand band)
 		{
+			if (!string.IsNullOrEmpty(band.AddButtonCaption))
+				return band.AddButtonCaption;
 			return "Add " + (string.IsNullOrEmpty(band.Header.Caption) ? band.Key : band.Header.Caption);
 		}
 

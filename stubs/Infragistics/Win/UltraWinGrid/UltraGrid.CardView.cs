@@ -174,8 +174,22 @@ namespace Infragistics.Win.UltraWinGrid
 			return true;
 		}
 
-		/// <summary>While labels are sized the band's LabelWidth follows the mouse; over a label edge that sizes the cursor shows it.</summary>
 		protected override void OnMouseMove(MouseEventArgs e)
+		{
+			// Hovering changes no line: the move's handlers share one layout of the lines.
+			this.heldLines = e.Button == MouseButtons.None ? this.GetLines() : null;
+			try
+			{
+				this.MoveMouse(e);
+			}
+			finally
+			{
+				this.heldLines = null;
+			}
+		}
+
+		/// <summary>While labels are sized the band's LabelWidth follows the mouse; over a label edge that sizes the cursor shows it.</summary>
+		private void MoveMouse(MouseEventArgs e)
 		{
 			base.OnMouseMove(e);
 			this.TrackElementsUnderMouse(e.Location);

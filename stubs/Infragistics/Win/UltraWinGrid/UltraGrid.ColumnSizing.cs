@@ -1,6 +1,6 @@
 // Stand-in for the vendor control library (not its code): sizing columns by dragging a header's right edge (the rest of the grid
 // is in UltraGrid.cs). Where the band's (else the layout's) AllowColSizing isn't None and the column's width isn't locked, the
-// mouse over a header's right edge shows the sizing cursor, and a left press there drags the edge: the column takes the width the
+// mouse over a header's right edge (or a cell's right border, as the ColumnSizingArea says) shows the sizing cursor, and a left press there drags the edge: the column takes the width the
 // mouse gives it (within its MinWidth and MaxWidth, at least one pixel) while the other columns keep theirs; AfterColPosChanged
 // follows the drag.
 using System;
@@ -29,17 +29,30 @@ namespace Infragistics.Win.UltraWinGrid
 			return allow != AllowColSizing.None && !column.LockedWidth;
 		}
 
-		/// <summary>The column whose header's right edge (three pixels either side) is at the point and may be sized (null: none).</summary>
+		/// <summary>The column whose header's right edge, or cell's right border (three pixels either side), is at the point and may be sized there (null: none).</summary>
 		private UltraGridColumn SizableColumnAt(Point point)
 		{
 			foreach (KeyValuePair<HeaderBase, Rectangle> bounds in this.GetHeaderBounds())
 			{
 				ColumnHeader header = bounds.Key as ColumnHeader;
 				if (header != null && point.Y >= bounds.Value.Top && point.Y < bounds.Value.Bottom && Math.Abs(point.X - bounds.Value.Right) <= 3
-					&& bounds.Value.Width > 0 && this.AllowsColSizing(header.Column))
+					&& bounds.Value.Width > 0 && this.AllowsColSizing(header.Column) && this.SizesByArea(header.Column, true))
 					return header.Column;
 			}
+			int y;
+			UltraGridRow row = this.GetLineAt(point, out y) as UltraGridRow;
+			if (row != null)
+				foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(row.Band, y))
+					if (Math.Abs(point.X - bounds.Value.Right) <= 3 && bounds.Value.Width > 0 && this.AllowsColSizing(bounds.Key) && this.SizesByArea(bounds.Key, false))
+						return bounds.Key;
 			return null;
+		}
+
+		/// <summary>Whether the band's (else the layout's) ColumnSizingArea sizes the column by its header's edge (header), else by its cells' borders: headers only by default, cells only, or both (EntireColumn).</summary>
+		private bool SizesByArea(UltraGridColumn column, bool header)
+		{
+			ColumnSizingArea area = column.Band != null && column.Band.Override.ColumnSizingArea != ColumnSizingArea.Default ? column.Band.Override.ColumnSizingArea : this.displayLayout.Override.ColumnSizingArea;
+			return area == ColumnSizingArea.EntireColumn || (header ? area != ColumnSizingArea.CellsOnly : area == ColumnSizingArea.CellsOnly);
 		}
 
 		/// <summary>A left press on a sizable header edge starts sizing its column; true where it did.</summary>

@@ -15,7 +15,7 @@ namespace Infragistics.Win.UltraWinGrid
 
 		private void HookDataErrorTips()
 		{
-			this.MouseMove += (s, e) => this.ShowDataErrorTip(this.DataErrorAt(e.Location), e.Location);
+			this.MouseMove += (s, e) => this.ShowDataErrorTip(this.DataErrorAt(e.Location) ?? this.ToolTipTextAt(e.Location), e.Location);
 			this.MouseLeave += (s, e) => this.ShowDataErrorTip(null, Point.Empty);
 		}
 
@@ -99,7 +99,7 @@ namespace Infragistics.Win.UltraWinGrid
 			return selector > 0 && point.X >= left && point.X < left + selector ? this.RowDataError(row) : null;
 		}
 
-		/// <summary>Over an error the tip shows its text beside the mouse; elsewhere the tip goes.</summary>
+		/// <summary>Over an error (else over a ToolTipText) the tip shows its text beside the mouse; elsewhere the tip goes.</summary>
 		private void ShowDataErrorTip(string text, Point point)
 		{
 			if (text == this.dataErrorTipText)

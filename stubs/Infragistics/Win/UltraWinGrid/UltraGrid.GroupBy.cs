@@ -282,12 +282,14 @@ namespace Infragistics.Win.UltraWinGrid
 					continue;
 				// The summary and filter buttons keep their press.
 				Rectangle? filterButton = this.FilterButtonRect(header.Column, bounds.Value);
-				if ((this.AllowsRowSummaries(header.Band) && point.X >= bounds.Value.Right - this.LineHeight) || (filterButton.HasValue && filterButton.Value.Contains(point)))
+				if ((this.AllowsRowSummaries(header.Column) && point.X >= bounds.Value.Right - this.LineHeight) || (filterButton.HasValue && filterButton.Value.Contains(point)))
 					return false;
 				this.EndCellEdit(true);
 				this.groupByPressColumn = header.Column;
 				this.groupByPressInBox = false;
 				this.groupByPressPoint = point;
+				// The grid keeps the mouse while a header is dragged off it (onto a column chooser).
+				this.Capture = true;
 				return true;
 			}
 			return false;
@@ -331,7 +333,7 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		/// <summary>
-		/// The press ends: a header dropped on the box groups its band by the column; a group-by button dropped outside the box
+		/// The press ends: a header dropped on the box groups its band by the column, on a column chooser of the grid hides it; a group-by button dropped outside the box
 		/// ungroups its column; a button clicked turns its sort round; a header clicked does what a header press does.
 		/// </summary>
 		private void OnGroupByMouseUp(object sender, MouseEventArgs e)
@@ -346,6 +348,8 @@ namespace Infragistics.Win.UltraWinGrid
 			bool overBox = this.GroupByBoxRect().Contains(e.Location);
 			if (!this.groupByPressInBox && !dragged)
 				this.OnHeaderMouseDown(this.groupByPressPoint);
+			else if (!this.groupByPressInBox && !overBox && this.DropOnColumnChooser(column, e.Location))
+				this.Invalidate();
 			else if (!this.groupByPressInBox && overBox && !column.IsGroupByColumn)
 				this.ChangeGroupBy(column, () => column.Band.SortedColumns.Add(column, column.SortIndicator == SortIndicator.Descending, true));
 			else if (!this.groupByPressInBox && !overBox && this.AllowsColMoving(column.Band))

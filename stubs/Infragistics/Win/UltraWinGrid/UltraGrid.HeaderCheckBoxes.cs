@@ -39,7 +39,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (alignment != HeaderCheckBoxAlignment.Right)
 				return new Rectangle(header.X + 3, top, size, size);
 			Rectangle? filterButton = this.FilterButtonRect(column, header);
-			int right = filterButton.HasValue ? filterButton.Value.Left - 2 : header.Right - (this.AllowsRowSummaries(column.Band) ? this.LineHeight : 3);
+			int right = filterButton.HasValue ? filterButton.Value.Left - 2 : header.Right - (this.AllowsRowSummaries(column) ? this.LineHeight : 3);
 			return new Rectangle(right - size, top, size, size);
 		}
 
@@ -57,17 +57,14 @@ namespace Infragistics.Win.UltraWinGrid
 			if (!(header.Column.EditorResolved is CheckEditor) || header.CheckBoxSynchronizationResolved == HeaderCheckBoxSynchronization.None)
 				return this.checkedHeaders.Contains(header) ? CheckState.Checked : CheckState.Unchecked;
 			List<UltraGridCell> cells = this.HeaderCheckCells(header, rows).ToList();
-			int checkedCount = cells.Count(c => object.Equals(c.Value, true));
-			return cells.Count > 0 && checkedCount == cells.Count ? CheckState.Checked : checkedCount > 0 ? CheckState.Indeterminate : CheckState.Unchecked;
+			int checkedCount = cells.Count(c => this.CellCheckState(c) == CheckState.Checked);
+			int uncheckedCount = cells.Count(c => this.CellCheckState(c) == CheckState.Unchecked);
+			return cells.Count > 0 && checkedCount == cells.Count ? CheckState.Checked : uncheckedCount == cells.Count ? CheckState.Unchecked : CheckState.Indeterminate;
 		}
 
 		private void DrawHeaderCheckBox(Graphics graphics, ColumnHeader header, RowsCollection rows, Rectangle box)
 		{
-			CheckState state = this.HeaderCheckState(header, rows);
-			if (state == CheckState.Indeterminate)
-				ControlPaint.DrawMixedCheckBox(graphics, box, ButtonState.Flat | ButtonState.Checked);
-			else
-				ControlPaint.DrawCheckBox(graphics, box, ButtonState.Flat | (state == CheckState.Checked ? ButtonState.Checked : ButtonState.Normal));
+			DrawCheckState(graphics, box, this.HeaderCheckState(header, rows));
 		}
 
 		/// <summary>A press on a header's check box flips its check (and that of the cells it checks); true when the press was on one.</summary>

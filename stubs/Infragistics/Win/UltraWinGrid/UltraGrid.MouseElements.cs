@@ -15,6 +15,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Raises the leave and enter events for the change of the elements under the point (none: the mouse left the grid).</summary>
 		private void TrackElementsUnderMouse(Point? point)
 		{
+			this.SetHotElements(point);
 			List<UIElement> chain = new List<UIElement>();
 			if (point.HasValue)
 			{
@@ -29,6 +30,9 @@ namespace Infragistics.Win.UltraWinGrid
 				same++;
 			if (same == chain.Count && same == this.elementsUnderMouse.Count)
 			{
+				// The new elements keep the tool tip items that handlers gave the ones they stand for.
+				for (int i = 0; i < chain.Count; i++)
+					chain[i].ToolTipItem = this.elementsUnderMouse[i].ToolTipItem;
 				this.elementsUnderMouse = chain;
 				return;
 			}
@@ -56,11 +60,14 @@ namespace Infragistics.Win.UltraWinGrid
 			return color;
 		}
 
-		/// <summary>The back colour of the cell's appearance, else its data error colour, else its value-based appearance, else its column's cell appearance, else its row's (Empty: none).</summary>
+		/// <summary>The back colour of the cell's appearance, else its hot track colour, else its data error colour, else its value-based appearance, else its column's cell appearance, else a fixed column's fixed cell appearance, else its row's (Empty: none).</summary>
 		private Color CellBackColor(UltraGridCell cell, Appearance valueAppearance)
 		{
 			if (cell.HasAppearance && !cell.Appearance.BackColor.IsEmpty)
 				return cell.Appearance.BackColor;
+			Color hotBack = this.HotCellColor(cell, appearance => appearance.BackColor);
+			if (!hotBack.IsEmpty)
+				return hotBack;
 			Color errorBack = this.DataErrorColor(cell, true);
 			if (!errorBack.IsEmpty)
 				return errorBack;
@@ -68,6 +75,9 @@ namespace Infragistics.Win.UltraWinGrid
 				return valueAppearance.BackColor;
 			if (cell.Column.HasCellAppearance && !cell.Column.CellAppearance.BackColor.IsEmpty)
 				return cell.Column.CellAppearance.BackColor;
+			Color fixedBack = this.FixedCellColor(cell.Column, appearance => appearance.BackColor);
+			if (!fixedBack.IsEmpty)
+				return fixedBack;
 			Color rowColor = this.RowColor(cell.Row, true);
 			return rowColor.IsEmpty ? this.AlphaLevelBackColor(cell.Row.Band, o => o.CellAppearance, SystemColors.Window) : rowColor;
 		}
@@ -107,12 +117,14 @@ namespace Infragistics.Win.UltraWinGrid
 						graphics.FillRectangle(brush, this.ClientRectangle);
 		}
 
-		/// <summary>The width of the band's row selectors: shown unless the band's, else the layout's RowSelectors is False; the band's, else the layout's RowSelectorWidth where set, else twice as wide where they hold the fixed row button.</summary>
+		/// <summary>The width of the band's row selectors: shown unless the band's, else the layout's RowSelectors is False; the band's, else the layout's RowSelectorWidth where set, else twice as wide where they hold the fixed row button, and wide enough for the active row's mark and the largest number (at least two digits) where they number the rows.</summary>
 		private int RowSelectorWidth(UltraGridBand band)
 		{
 			DefaultableBoolean show = band.Override.RowSelectors != DefaultableBoolean.Default ? band.Override.RowSelectors : this.displayLayout.Override.RowSelectors;
 			int width = band.Override.RowSelectorWidth > 0 ? band.Override.RowSelectorWidth : this.displayLayout.Override.RowSelectorWidth;
-			return show == DefaultableBoolean.False ? 0 : width > 0 ? width : Infragistics.Win.Touch.UltraTouchProvider.Scale(this, BandIndent * (this.ShowsFixedRowButton(band) ? 2 : 1));
+			RowSelectorNumberStyle numbers = band.Override.RowSelectorNumberStyle != RowSelectorNumberStyle.None ? band.Override.RowSelectorNumberStyle : this.displayLayout.Override.RowSelectorNumberStyle;
+			int numbered = numbers == RowSelectorNumberStyle.RowIndex ? 13 + System.Windows.Forms.TextRenderer.MeasureText(Math.Max(this.Rows.Count, 99).ToString(), this.Font).Width : 0;
+			return show == DefaultableBoolean.False ? 0 : width > 0 ? width : Math.Max(numbered, Infragistics.Win.Touch.UltraTouchProvider.Scale(this, BandIndent * (this.ShowsFixedRowButton(band) ? 2 : 1)));
 		}
 
 		/// <summary>A row's selector left of its cells, in its selector appearance's back colour (a fixed row's in the fixed row selector appearance's), marked where the row is active, with the fixed row button where the band shows it.</summary>
@@ -126,7 +138,7 @@ namespace Infragistics.Win.UltraWinGrid
 			bool inError = this.RowDataError(row) != null;
 			Color errorBack = inError ? this.DataErrorAppearanceColor(row.Band, o => o.DataErrorRowSelectorAppearance, true) : Color.Empty;
 			Color fixedBack = this.IsFixed(row) ? this.displayLayout.Override.FixedRowSelectorAppearance.BackColor : Color.Empty;
-			Color back = !errorBack.IsEmpty ? errorBack : !row.RowSelectorAppearance.BackColor.IsEmpty ? row.RowSelectorAppearance.BackColor : fixedBack;
+			Color back = !errorBack.IsEmpty ? errorBack : !row.RowSelectorAppearance.BackColor.IsEmpty ? row.RowSelectorAppearance.BackColor : !this.HotRowSelectorColor(row).IsEmpty ? this.HotRowSelectorColor(row) : fixedBack;
 			// A RowSelectorStyle (the band's, else the layout's) gives the selectors its look.
 			this.DrawHeaderFace(graphics, box, back.IsEmpty ? SystemColors.Control : back, !back.IsEmpty, row.Band.Override.RowSelectorStyle != HeaderStyle.Default ? row.Band.Override.RowSelectorStyle : this.displayLayout.Override.RowSelectorStyle, false);
 			if (inError)
@@ -140,6 +152,7 @@ namespace Infragistics.Win.UltraWinGrid
 				int middle = box.Y + box.Height / 2;
 				graphics.FillPolygon(SystemBrushes.ControlText, new[] { new Point(box.X + 5, middle - 4), new Point(box.X + 5, middle + 4), new Point(box.X + 9, middle) });
 			}
+			this.DrawRowSelectorImage(graphics, row, y);
 			this.DrawFixedRowButton(graphics, row, y);
 		}
 

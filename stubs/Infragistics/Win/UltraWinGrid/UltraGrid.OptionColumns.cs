@@ -64,6 +64,14 @@ namespace Infragistics.Win.UltraWinGrid
 			return bounds;
 		}
 
+		/// <summary>The width the column's option set takes with its items side by side (0: no option set).</summary>
+		internal int OptionSetWidth(UltraGridColumn column)
+		{
+			Infragistics.Win.UltraWinEditors.UltraOptionSet optionSet = OptionSetOf(column);
+			List<KeyValuePair<ValueListItem, Rectangle>> bounds = optionSet == null ? null : this.OptionSetItemBounds(optionSet, new Rectangle(0, 0, int.MaxValue / 2, 0));
+			return bounds == null || bounds.Count == 0 ? 0 : bounds[bounds.Count - 1].Value.Right + 3;
+		}
+
 		private static bool IsItemValue(ValueListItem item, object value)
 		{
 			return object.Equals(item.DataValue, value) || (item.DataValue != null && value != null && !(value is System.DBNull) && item.DataValue.ToString() == value.ToString());

@@ -47,9 +47,13 @@ namespace Infragistics.Win.UltraWinGrid
 				int fixedHeight = this.FixedTopHeight + this.FixedBottomHeight;
 				this.vScrollBar.SmallChange = this.LineHeight;
 				this.vScrollBar.LargeChange = Math.Max(1, this.RowsAreaHeight - fixedHeight);
-				this.vScrollBar.Maximum = linesHeight - fixedHeight - 1;
+				// A Maximum lowered below the value would clamp it, and the clamped value would come back as the offset: the value follows the offset first then.
+				int maximum = linesHeight - fixedHeight - 1, value = Math.Max(0, Math.Min(this.scrollOffset, maximum));
+				if (this.vScrollBar.Value > maximum)
+					this.vScrollBar.Value = value;
+				this.vScrollBar.Maximum = maximum;
 				if (this.vScrollBar.Value != this.scrollOffset)
-					this.vScrollBar.Value = Math.Max(0, Math.Min(this.scrollOffset, this.vScrollBar.Maximum));
+					this.vScrollBar.Value = value;
 			}
 			// The columns give up the scroll bar's width while it shows, so the lines are drawn again when it comes or goes.
 			if (this.vScrollBar.Visible != needed)

@@ -60,7 +60,8 @@ namespace Infragistics.Win.UltraWinGrid
 				this.lineSpaces[i] = this.GetLineSpace(lines, i);
 				this.lineTops[i] = this.spaceTops[i] + this.lineSpaces[i].Before;
 				UltraGridRow row = lines[i] as UltraGridRow;
-				this.lineHeights[i] = row != null && this.rowHeights.ContainsKey(row) ? this.rowHeights[row] : this.LineHeight;
+				if (row == null || !this.rowHeights.TryGetValue(row, out this.lineHeights[i]))
+					this.lineHeights[i] = this.lineHeight;
 				this.spaceTops[i + 1] = this.lineTops[i] + this.lineHeights[i] + this.lineSpaces[i].After;
 			}
 			// The top band's fixed rows on the bottom stay in view there, with the add row and the summaries below them.
@@ -72,7 +73,7 @@ namespace Infragistics.Win.UltraWinGrid
 				this.fixedBottomStart = --start;
 		}
 
-		/// <summary>The space round the line: the filter row's, the add row's and the summary footer's spacing, and the separators SpecialRowSeparator asks for.</summary>
+		/// <summary>The space round the line: a data row's own spacing, the filter row's, the add row's and the summary footer's spacing, and the separators SpecialRowSeparator asks for.</summary>
 		private LineSpace GetLineSpace(List<object> lines, int index)
 		{
 			LineSpace space = new LineSpace();
@@ -82,13 +83,20 @@ namespace Infragistics.Win.UltraWinGrid
 			RowsCollection captionRows = line as RowsCollection;
 			List<SummaryValue> summaries = line as List<SummaryValue>;
 			RowsCollection rows = row != null ? row.ParentCollection : captionRows ?? (summaries != null && summaries.Count > 0 ? summaries[0].ParentRows : null);
-			if (rows == null || rows.Band == null || row is UltraGridGroupByRow)
+			// A data row has its own RowSpacingBefore/After round it; one that is neither the add row nor fixed no other space.
+			if (row != null && row.ListObject != null && !(row is UltraGridGroupByRow))
+			{
+				space.Before = Math.Max(0, row.RowSpacingBefore);
+				space.After = Math.Max(0, row.RowSpacingAfter);
+			}
+			if (rows == null || rows.Band == null || row is UltraGridGroupByRow || (row != null && row.ListObject != null && row != rows.AddRow && !this.IsFixed(row)))
 				return space;
 			UltraGridOverride own = this.BandOverride(rows.Band), layout = this.displayLayout.Override;
-			Func<Func<UltraGridOverride, int>, int> spacing = part => Math.Max(0, part(own) > 0 ? part(own) : part(layout));
+			// Local functions: a million plain rows allocate no closures here.
+			int spacing(Func<UltraGridOverride, int> part) => Math.Max(0, part(own) > 0 ? part(own) : part(layout));
 			SpecialRowSeparator separators = own.SpecialRowSeparator != SpecialRowSeparator.None && own.SpecialRowSeparator != SpecialRowSeparator.Default ? own.SpecialRowSeparator : layout.SpecialRowSeparator;
 			int height = own.SpecialRowSeparatorHeight >= 0 ? own.SpecialRowSeparatorHeight : layout.SpecialRowSeparatorHeight >= 0 ? layout.SpecialRowSeparatorHeight : 4;
-			Func<SpecialRowSeparator, int> separator = kind => (separators & kind) != 0 ? height : 0;
+			int separator(SpecialRowSeparator kind) => (separators & kind) != 0 ? height : 0;
 			AllowAddNew addNew = this.GetAllowAddNew(rows.Band);
 			bool addRowOnTop = addNew == AllowAddNew.FixedAddRowOnTop || addNew == AllowAddNew.TemplateOnTop || addNew == AllowAddNew.TemplateOnTopWithTabRepeat;
 			if (captionRows != null && last)

@@ -1,5 +1,6 @@
 // Stand-in for the vendor control library (not its code): a column's value limits (the rest of the grid is in UltraGrid.cs).
-// A value entered in a cell below the column's MinValue, not above its MinValueExclusive, or above its MaxValue is refused:
+// A value entered in a cell below the column's MinValue, not above its MinValueExclusive, above its MaxValue, or refused by an
+// enforced XSD schema (UltraGrid.Xsd.cs) is refused:
 // the grid raises its data error (Error, then its message) and the cell keeps its value.
 using System;
 using System.Globalization;
@@ -20,6 +21,8 @@ namespace Infragistics.Win.UltraWinGrid
 				else if (CompareToLimit(value, column.MaxValue) > 0)
 					refusal = string.Format(CultureInfo.CurrentCulture, "{0}: {1} is more than the maximum, {2}.", column.Key, value, column.MaxValue);
 			}
+			if (refusal == null)
+				refusal = this.XsdRefusal(column, value);
 			if (refusal == null)
 				return true;
 			this.OnDataError(new ArgumentException(refusal));

@@ -24,6 +24,7 @@ namespace Infragistics.Win.UltraWinGrid
 			this.selected = new Selected(this);
 			this.HookGroupByMouse();
 			this.HookDataErrorTips();
+			this.HookCellDragSelection();
 			this.HookColumnSizing();
 		}
 
@@ -89,7 +90,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private UltraGridCell lastCellDown;
 		private int lastCellDownTime;
 
-		/// <summary>A double click on a cell raises DoubleClickCell and DoubleClickRow (cell area); on a row of a band that has a row edit template it shows the template for the row.</summary>
+		/// <summary>A double click on a cell raises DoubleClickCell and DoubleClickRow (cell area), on a row selector DoubleClickRow (row selector area), on a column header DoubleClickHeader; on a row of a band that has a row edit template shown on a double click it shows the template for the row.</summary>
 		protected override void OnMouseDoubleClick(MouseEventArgs e)
 		{
 			base.OnMouseDoubleClick(e);
@@ -98,7 +99,13 @@ namespace Infragistics.Win.UltraWinGrid
 				this.DoubleClickCell(this, new DoubleClickCellEventArgs { Cell = cell });
 			if (cell != null && this.DoubleClickRow != null)
 				this.DoubleClickRow(this, new DoubleClickRowEventArgs { Row = cell.Row, RowArea = RowArea.CellArea });
-			if (cell != null && cell.Row.Band.RowEditTemplate != null)
+			UltraGridRow selectorRow = cell == null && e.Button == MouseButtons.Left ? this.RowSelectorAt(e.Location) : null;
+			if (selectorRow != null && this.DoubleClickRow != null)
+				this.DoubleClickRow(this, new DoubleClickRowEventArgs { Row = selectorRow, RowArea = RowArea.RowSelectorArea });
+			HeaderBase header = cell == null && selectorRow == null && e.Button == MouseButtons.Left ? this.GetHeaderBounds().Where(b => b.Value.Contains(e.Location)).Select(b => b.Key).FirstOrDefault() : null;
+			if (header != null && this.DoubleClickHeader != null)
+				this.DoubleClickHeader(this, new DoubleClickHeaderEventArgs { Header = header });
+			if (cell != null && cell.Row.Band.RowEditTemplate != null && (this.RowEditTemplateUITypeOf(cell.Row.Band) & RowEditTemplateUIType.OnDoubleClickRow) != 0)
 				cell.Row.ShowEditTemplate();
 			// A double click on a cell not being edited expands or collapses its row.
 			else if (cell != null && !cell.IsInEditMode && this.ShowsExpansionIndicator(cell.Row))
@@ -141,14 +148,15 @@ namespace Infragistics.Win.UltraWinGrid
 		private Infragistics.Win.UltraWinCalcManager.UltraCalcManager calcManager;
 		public bool SupportThemes { get; set; } = true;
 
-		/// <summary>Where the band or the layout allows row summaries, a column header shows a summary button at its right end.</summary>
-		private bool AllowsRowSummaries(UltraGridBand band)
+		/// <summary>Where the column, else its band, else the layout allows row summaries (of any kind, or by its data type), its header shows a summary button at its right end.</summary>
+		private bool AllowsRowSummaries(UltraGridColumn column)
 		{
-			return band.Override.AllowRowSummaries == AllowRowSummaries.True
-				|| (band.Override.AllowRowSummaries == AllowRowSummaries.Default && this.displayLayout.Override.AllowRowSummaries == AllowRowSummaries.True);
+			AllowRowSummaries allow = column.AllowRowSummaries != AllowRowSummaries.Default ? column.AllowRowSummaries
+				: column.Band.Override.AllowRowSummaries != AllowRowSummaries.Default ? column.Band.Override.AllowRowSummaries : this.displayLayout.Override.AllowRowSummaries;
+			return allow != AllowRowSummaries.Default && allow != AllowRowSummaries.False;
 		}
 
-		/// <summary>A left press on a column header: on its summary button raises BeforeSummaryDialog; else selects the column where the layout selects single columns (raising BeforeSelectChange, whose cancel keeps the selection, then AfterSelectChange).</summary>
+		/// <summary>A left press on a column header: on its summary button raises BeforeSummaryDialog and, unless cancelled, shows the summary dialog; else selects the column where the layout selects single columns (raising BeforeSelectChange, whose cancel keeps the selection, then AfterSelectChange).</summary>
 		private void OnHeaderMouseDown(Point point)
 		{
 			foreach (KeyValuePair<HeaderBase, Rectangle> bounds in this.GetHeaderBounds())
@@ -156,13 +164,15 @@ namespace Infragistics.Win.UltraWinGrid
 				ColumnHeader header = bounds.Key as ColumnHeader;
 				if (header == null || !bounds.Value.Contains(point))
 					continue;
-				if (this.OnHeaderCheckBoxMouseDown(header, bounds.Value, point))
+				if (this.OnHeaderCheckBoxMouseDown(header, bounds.Value, point) || this.OnPinButtonMouseDown(header, bounds.Value, point))
 					return;
-				if (this.AllowsRowSummaries(header.Band) && point.X >= bounds.Value.Right - this.LineHeight)
+				if (this.AllowsRowSummaries(header.Column) && point.X >= bounds.Value.Right - this.LineHeight)
 				{
 					BeforeSummaryDialogEventArgs e = new BeforeSummaryDialogEventArgs(header.Column);
 					if (this.BeforeSummaryDialog != null)
 						this.BeforeSummaryDialog(this, e);
+					if (!e.Cancel)
+						this.ShowSummaryDialog(header.Column);
 				}
 				else if (this.FilterButtonRect(header.Column, bounds.Value).HasValue && this.FilterButtonRect(header.Column, bounds.Value).Value.Contains(point))
 					this.ShowFilterDropDown(header.Column, bounds.Value);
@@ -261,7 +271,15 @@ namespace Infragistics.Win.UltraWinGrid
 				int lastColumn = columns.Count - 1;
 				UltraGridRow next = cell.Row.GetSibling(SiblingRow.Next);
 				UltraGridRow previous = cell.Row.GetSibling(SiblingRow.Previous);
-				if (action == UltraGridAction.NextCell || action == UltraGridAction.NextCellByTab)
+				AllowAddNew addNew = this.GetAllowAddNew(cell.Row.Band);
+				if (action == UltraGridAction.NextCellByTab && column == lastColumn && cell.Row.ParentCollection != null && cell.Row.ParentCollection.AddRow == cell.Row && addNew != AllowAddNew.No && addNew != AllowAddNew.Yes)
+				{
+					// Tab from the last cell of a row added from the add row commits it and goes on to the add row shown afresh.
+					cell.Row.HasPendingUpdate = false;
+					cell.Row.Update();
+					target = cell.Row.ParentCollection.TemplateAddRow.Cells[columns[0]];
+				}
+				else if (action == UltraGridAction.NextCell || action == UltraGridAction.NextCellByTab)
 					target = column < lastColumn ? cell.Row.Cells[columns[column + 1]] : next == null ? null : next.Cells[columns[0]];
 				else if (action == UltraGridAction.PrevCell || action == UltraGridAction.PrevCellByTab)
 					target = column > 0 ? cell.Row.Cells[columns[column - 1]] : previous == null ? null : previous.Cells[columns[lastColumn]];
@@ -691,6 +709,8 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The grid's own message for a value its cell refuses.</summary>
 		private void ShowDataErrorMessage(Exception exception)
 		{
+			// The message can show from inside a mouse press: the grid lets the mouse go, so the form's controls get their clicks after it.
+			this.Capture = false;
 			MessageBox.Show(this.FindForm(), "The value could not be saved: " + exception.Message, "Data Error", MessageBoxButtons.OK, MessageBoxIcon.Error);
 		}
 
@@ -705,8 +725,11 @@ namespace Infragistics.Win.UltraWinGrid
 		private void DeleteListObject(object listObject)
 		{
 			System.Data.DataRowView view = listObject as System.Data.DataRowView;
+			Infragistics.Win.UltraWinDataSource.UltraDataRow dataRow = listObject as Infragistics.Win.UltraWinDataSource.UltraDataRow;
 			if (view != null)
 				view.Delete();
+			else if (dataRow != null)
+				dataRow.ParentCollection.Remove(dataRow);
 			else if (this.list != null)
 				this.list.Remove(listObject);
 		}
@@ -789,12 +812,14 @@ namespace Infragistics.Win.UltraWinGrid
 
 		private System.Windows.Forms.TextBox headerEditBox;
 
-		/// <summary>The schema last enforced (the stand-in keeps it; it validates no cell values against it).</summary>
-		private System.Xml.Schema.XmlSchema xsdConstraints;
+		/// <summary>The schema last enforced, compiled (entered values are checked against it: UltraGrid.Xsd.cs).</summary>
+		private System.Xml.Schema.XmlSchemaSet xsdConstraints;
 
 		public void EnforceXsdConstraints(System.IO.Stream schemaStream)
 		{
-			this.xsdConstraints = System.Xml.Schema.XmlSchema.Read(schemaStream, null);
+			this.xsdConstraints = new System.Xml.Schema.XmlSchemaSet();
+			this.xsdConstraints.Add(System.Xml.Schema.XmlSchema.Read(schemaStream, null));
+			this.xsdConstraints.Compile();
 		}
 
 		public void ClearXsdConstraints()
@@ -1010,8 +1035,11 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The lines shown, top to bottom: a RowsCollection stands for the caption line of its band, an UltraGridRow for a row, a List&lt;SummaryValue&gt; for a summary line.</summary>
 		private List<object> GetLines()
 		{
+			if (this.heldLines != null)
+				return this.heldLines;
 			List<object> lines = new List<object>();
 			this.rowHeights.Clear();
+			this.lineHeight = this.LineHeight;
 			this.AddCaptionLine(lines);
 			this.AddGroupByBoxLines(lines);
 			this.AddAddNewBoxLines(lines);
@@ -1027,11 +1055,20 @@ namespace Infragistics.Win.UltraWinGrid
 				this.fixedLineCount = 0;
 				this.fixedBottomStart = lines.Count;
 			}
+			// The scrolled lines start whole under those that stay in view: an offset that would cut a line moves on to the next line's top.
+			int top = Array.BinarySearch(this.spaceTops, this.scrollOffset + this.FixedTopHeight);
+			if (top < 0 && ~top < lines.Count)
+				this.scrollOffset = this.spaceTops[~top] - this.FixedTopHeight;
+			if (this.holdsLines)
+				this.heldLines = lines;
 			return lines;
 		}
 
 		/// <summary>How many of the top lines stay in view.</summary>
 		private int fixedLineCount;
+
+		/// <summary>The lines GetLines gives while a mouse move is handled (null: it lays them out).</summary>
+		private List<object> heldLines;
 
 		/// <summary>Whether a top line stays in view: the group-by and add-new boxes, the top band's headers and filter row, an add row fixed on top, its rows fixed on top.</summary>
 		private bool StaysInView(object line)
@@ -1101,14 +1138,19 @@ namespace Infragistics.Win.UltraWinGrid
 			// A summary line (a List<SummaryValue>) lists the summaries shown on it.
 			lines.AddRange(rows.SummaryValues.GetLines(true));
 			List<KeyValuePair<UltraGridColumn, Rectangle>> multiLine = this.AutoSizedMultiLineCells(rows.Band);
+			// Only rows sized to their multiline text are measured one by one; the band's other rows share one height, kept where it isn't a line's.
+			int bandHeight = -1;
 			foreach (UltraGridRow row in this.RowsInShownOrder(rows))
 			{
 				if (row.HiddenResolved || (addRow && row == rows.AddRow))
 					continue;
-				this.rowHeights[row] = this.RowHeight(row, multiLine);
+				int height = multiLine.Count > 0 || bandHeight < 0 ? this.RowHeight(row, multiLine) : bandHeight;
+				bandHeight = multiLine.Count > 0 ? -1 : height;
+				if (height != this.lineHeight)
+					this.rowHeights[row] = height;
 				lines.Add(row);
 				AddAutoPreviewLine(row, lines);
-				if (row.Expanded)
+				if (row.Expanded && this.displayLayout.ViewStyle != ViewStyle.SingleBand)
 					foreach (RowsCollection childRows in row.ChildRowsCollections)
 						if (this.AddChildBandLine(row, childRows, lines))
 							AddLines(childRows, lines);
@@ -1161,6 +1203,9 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The rows' heights in the lines last laid out (RowHeight).</summary>
 		private readonly Dictionary<UltraGridRow, int> rowHeights = new Dictionary<UltraGridRow, int>();
 
+		/// <summary>LineHeight when the lines were last laid out (the height of a row not in rowHeights).</summary>
+		private int lineHeight;
+
 		/// <summary>The row's height: a line, or the band's (else the layout's) MinRowHeight and the layout's DefaultRowHeight where higher; where rows size to their content,
 		/// as high as the wrapped text of its tallest multiline cell (up to RowSizingAutoMaxLines text lines where set) and the controls that draw its cells (a grid drawing a cell: as high as its rows).</summary>
 		private int RowHeight(UltraGridRow row, List<KeyValuePair<UltraGridColumn, Rectangle>> multiLine)
@@ -1184,10 +1229,22 @@ namespace Infragistics.Win.UltraWinGrid
 					UltraGridRow sample = row.Band.ParentBand == null && this.rows.Count > 0 ? this.rows[0] : null;
 					height = Math.Max(height, sample != null ? container.GetRenderingHeight(sample.Cells[column].Value, sample.Cells[column].Text) : container.RenderingControl.Height);
 				}
-			return height;
+			return height + 2 * (this.CellSpacingOf(row.Band) + this.CellPaddingOf(row.Band));
 		}
 
-		/// <summary>The bounds of the band's shown columns (ordered by visible position) on the line at y: a button column is two lines wide, a column whose width was set is that wide, the others share the rest.</summary>
+		/// <summary>The space between each of the band's cells' borders and their text: the band's, else the layout's CellPadding.</summary>
+		private int CellPaddingOf(UltraGridBand band)
+		{
+			return Math.Max(0, band.Override.CellPadding > 0 ? band.Override.CellPadding : this.displayLayout.Override.CellPadding);
+		}
+
+		/// <summary>The space around each of the band's cells inside its row: the band's, else the layout's CellSpacing.</summary>
+		private int CellSpacingOf(UltraGridBand band)
+		{
+			return Math.Max(0, band.Override.CellSpacing > 0 ? band.Override.CellSpacing : this.displayLayout.Override.CellSpacing);
+		}
+
+		/// <summary>The bounds of the band's shown columns (ordered by visible position) on the line at y: a picture button column is two lines wide, a column whose width was set is that wide, the others share the rest (half of it where the horizontal view leaves room for child bands).</summary>
 		private List<KeyValuePair<UltraGridColumn, Rectangle>> GetCellBounds(UltraGridBand band, int y)
 		{
 			// Columns whose header is fixed on the left (where the layout uses fixed headers) come first, those fixed on the right last.
@@ -1195,12 +1252,14 @@ namespace Infragistics.Win.UltraWinGrid
 			List<UltraGridColumn> columns = band.Columns.Where(c => !c.Hidden && !this.HiddenByCollapsedGroup(c)).OrderBy(c => c.Header.VisiblePosition).OrderBy(GroupOrder).OrderBy(c => c.Header.FixOnRight == DefaultableBoolean.True ? 2 : fixedOnLeft(c) ? 0 : 1).ToList();
 			int indent = this.RowIndent(band) + this.RowSelectorWidth(band);
 			int buttonWidth = 2 * this.LineHeight;
-			int buttonColumns = columns.Count(c => c.Style == ColumnStyle.Button);
+			// A button column that shows a picture is two lines wide; one that shows its text is sized as a text column.
+			Func<UltraGridColumn, bool> pictureButton = c => c.Style == ColumnStyle.Button && c.CellButtonAppearance.Image != null;
+			int buttonColumns = columns.Count(pictureButton);
 			// A text column whose width was set keeps it; the others share what is left.
-			int setWidths = columns.Where(c => c.Style != ColumnStyle.Button && c.WidthSet).Sum(c => c.Width);
-			int textColumns = columns.Count(c => c.Style != ColumnStyle.Button && !c.WidthSet);
+			int setWidths = columns.Where(c => !pictureButton(c) && c.WidthSet).Sum(c => c.Width);
+			int textColumns = columns.Count(c => !pictureButton(c) && !c.WidthSet);
 			int room = Math.Max(0, this.RowsAreaWidth - indent - buttonColumns * buttonWidth);
-			int width = textColumns == 0 ? 0 : Math.Max(0, room - setWidths) / textColumns;
+			int width = textColumns == 0 ? 0 : Math.Max(0, room - setWidths) / textColumns / (this.LeavesRoomForChildBands(band) ? 2 : 1);
 			// Where the columns are auto-fitted, a set width that overruns the grid is narrowed to the room left (else the grid scrolls sideways).
 			int setUsed = 0;
 			List<KeyValuePair<UltraGridColumn, Rectangle>> bounds = new List<KeyValuePair<UltraGridColumn, Rectangle>>();
@@ -1212,12 +1271,12 @@ namespace Infragistics.Win.UltraWinGrid
 			int fixedLeft = indent;
 			foreach (UltraGridColumn column in columns)
 			{
-				int columnWidth = column.Style == ColumnStyle.Button ? buttonWidth : column.WidthSet ? (fit > 0 ? (int)(column.Width * fit) : autoFit ? Math.Min(column.Width, Math.Max(0, room - setUsed)) : column.Width) : width;
-				if (!autoFit && column.Style != ColumnStyle.Button && !column.WidthSet)
+				int columnWidth = pictureButton(column) ? buttonWidth : column.WidthSet ? (fit > 0 ? (int)(column.Width * fit) : autoFit ? Math.Min(column.Width, Math.Max(0, room - setUsed)) : column.Width) : width;
+				if (!autoFit && !pictureButton(column) && !column.WidthSet)
 					columnWidth = Math.Max(columnWidth, TextRenderer.MeasureText(column.Header.Caption ?? column.Key ?? string.Empty, this.Font).Width + 16);
-				if (column.Style != ColumnStyle.Button && !column.WidthSet)
+				if (!pictureButton(column) && !column.WidthSet)
 					column.ShownWidth = columnWidth;
-				if (column.Style != ColumnStyle.Button && column.WidthSet)
+				if (!pictureButton(column) && column.WidthSet)
 					setUsed += columnWidth;
 				// A column fixed on the left stays at the left edge and the others scroll under it.
 				if (fixedOnLeft(column))
@@ -1243,7 +1302,7 @@ namespace Infragistics.Win.UltraWinGrid
 			int fixedRight = 0;
 			for (int i = 0; i < columns.Count; i++)
 				if (columns[i].Header.FixOnRight == DefaultableBoolean.True)
-					fixedRight += columns[i].Style == ColumnStyle.Button ? buttonWidth : bounds[i].Value.Width;
+					fixedRight += pictureButton(columns[i]) ? buttonWidth : bounds[i].Value.Width;
 			if (fixedRight > 0 && x > this.RowsAreaWidth)
 			{
 				int edge = this.RowsAreaWidth - fixedRight;
@@ -1265,7 +1324,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The band's cell select type, else the layout's.</summary>
 		private SelectType GetSelectTypeCell(UltraGridBand band)
 		{
-			return band.Override.SelectTypeCell != SelectType.None ? band.Override.SelectTypeCell : this.displayLayout.Override.SelectTypeCell;
+			return band.Override.SelectTypeCell != SelectType.Default ? band.Override.SelectTypeCell : this.displayLayout.Override.SelectTypeCell;
 		}
 
 		/// <summary>The rows in view with their bounds and the bounds of their shown cells (the row and cell elements of the grid's element).</summary>
@@ -1474,7 +1533,9 @@ namespace Infragistics.Win.UltraWinGrid
 				UltraGridBand band = captionRows != null ? captionRows.Band : row.Band;
 				// The active row (where active appearances are on) and the selected rows are highlighted in the active row appearance's
 				// colours, else the system's; the filter row and the add row have a tinted background, rows a filter leaves out grey text.
-				bool rowActive = row != null && row.ListObject != null && ((row == this.ActiveRow && this.displayLayout.Override.ActiveAppearancesEnabled != DefaultableBoolean.False) || this.selected.Rows.Contains(row));
+				// Where a click selects cells, the active row isn't highlighted (its selected cells are).
+				CellClickAction bandClick = band.Override.CellClickAction != CellClickAction.Default ? band.Override.CellClickAction : this.displayLayout.Override.CellClickAction;
+				bool rowActive = row != null && row.ListObject != null && ((row == this.ActiveRow && this.displayLayout.Override.ActiveAppearancesEnabled != DefaultableBoolean.False && bandClick != CellClickAction.CellSelect) || this.selected.Rows.Contains(row));
 				Appearance activeAppearance = this.displayLayout.Override.ActiveRowAppearance;
 				Color highlightBack = activeAppearance != null && !activeAppearance.BackColor.IsEmpty ? activeAppearance.BackColor : SystemColors.Highlight;
 				Color highlightFore = activeAppearance != null && !activeAppearance.ForeColor.IsEmpty ? activeAppearance.ForeColor : SystemColors.HighlightText;
@@ -1499,16 +1560,21 @@ namespace Infragistics.Win.UltraWinGrid
 					DrawExpansionIndicator(e.Graphics, this.ExpansionIndicatorRect(row, y), row.Expanded);
 				// Headers of several lines are that much higher, their captions wrapped; a row is its RowHeight high, its multiline cells' text wrapped where it is higher than a line.
 				int headerLines = HeaderLineCount(lines, i);
-				foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(band, y))
+				// A column scrolled out of sight has no width and draws nothing.
+				foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(band, y).Where(b => b.Value.Width > 0))
 				{
 					Rectangle cellBounds = bounds.Value;
 					cellBounds.Height = headerLines * this.lineHeights[i];
-					Rectangle textBounds = Rectangle.Inflate(cellBounds, -3, 0);
+					// A row's cells stand their CellSpacing apart, each in its own border.
+					int spacing = captionRows == null ? this.CellSpacingOf(band) : 0;
+					cellBounds.Inflate(-spacing, -spacing);
+					int padding = captionRows == null ? this.CellPaddingOf(band) : 0;
+					Rectangle textBounds = Rectangle.Inflate(cellBounds, -3 - padding, -padding);
 					if (captionRows != null)
 					{
 						bool headerSelected = this.selected.Columns.Contains(bounds.Key.Header);
-						// A header's own appearance sets its colours, else the band's or the layout's header appearance.
-						Func<Func<Appearance, Color>, Color> headerColor = part => new[] { bounds.Key.Header.Appearance, band.Override.HeaderAppearance, this.displayLayout.Override.HeaderAppearance }.Select(a => a == null ? Color.Empty : part(a)).FirstOrDefault(c => !c.IsEmpty);
+						// The hot header appearance (of the header under the mouse), else a header's own appearance sets its colours, else (a fixed column's) the band's or the layout's fixed header appearance, else the band's or the layout's header appearance.
+						Func<Func<Appearance, Color>, Color> headerColor = part => new[] { this.HotHeaderAppearance(bounds.Key.Header), bounds.Key.Header.Appearance, this.FixedAppearance(bounds.Key, o => o.FixedHeaderAppearance, true), this.FixedAppearance(bounds.Key, o => o.FixedHeaderAppearance, false), bounds.Key.Band.Override.HeaderAppearance, this.displayLayout.Override.HeaderAppearance }.Select(a => a == null ? Color.Empty : part(a)).FirstOrDefault(c => !c.IsEmpty);
 						Color headerBack = headerSelected ? SystemColors.Highlight : headerColor(a => a.BackColor);
 						bool headerBackSet = !headerBack.IsEmpty;
 						if (headerBack.IsEmpty)
@@ -1524,14 +1590,23 @@ namespace Infragistics.Win.UltraWinGrid
 						this.DrawHeaderFace(e.Graphics, cellBounds, headerBack, headerBackSet, band.Override.HeaderStyle != HeaderStyle.Default ? band.Override.HeaderStyle : this.displayLayout.Override.HeaderStyle, this.UseOsThemes == DefaultableBoolean.False);
 						// A header shows its filter button (filter drop-down) and its sort indicator at its right end, left of the summary button.
 						Rectangle? filterButton = this.FilterButtonRect(bounds.Key, cellBounds);
-						int right = filterButton.HasValue ? filterButton.Value.Left - 2 : cellBounds.Right - (this.AllowsRowSummaries(band) ? this.LineHeight : 2);
+						int right = filterButton.HasValue ? filterButton.Value.Left - 2 : cellBounds.Right - (this.AllowsRowSummaries(bounds.Key) ? this.LineHeight : 2);
+						Rectangle? pin = this.PinButtonRect(bounds.Key, cellBounds);
+						if (pin.HasValue)
+						{
+							DrawPinButton(e.Graphics, pin.Value, this.IsFixedColumn(bounds.Key));
+							right = Math.Min(right, pin.Value.Left - 2);
+						}
 						if (filterButton.HasValue)
 							ControlPaint.DrawComboButton(e.Graphics, filterButton.Value, this.ColumnFiltersOf(captionRows)[bounds.Key].FilterConditions.Count > 0 ? ButtonState.Pushed : ButtonState.Normal);
 						// A header check box takes the caption's left (or its right end).
 						Rectangle? headerCheck = this.HeaderCheckBoxRect(bounds.Key, cellBounds);
 						if (headerCheck.HasValue)
 						{
+							System.Drawing.Drawing2D.GraphicsState unclipped = e.Graphics.Save();
+							e.Graphics.IntersectClip(cellBounds);
 							this.DrawHeaderCheckBox(e.Graphics, bounds.Key.Header, captionRows, headerCheck.Value);
+							e.Graphics.Restore(unclipped);
 							if (headerCheck.Value.X > cellBounds.X + 3)
 								right = headerCheck.Value.Left - 2;
 							else
@@ -1559,7 +1634,7 @@ namespace Infragistics.Win.UltraWinGrid
 							TextRenderer.DrawText(e.Graphics, bounds.Key.Header.Caption, headerFont ?? this.Font, textBounds, headerFore, headerLines > 1 ? (flags & ~TextFormatFlags.SingleLine & ~TextFormatFlags.VerticalCenter) | TextFormatFlags.WordBreak : flags);
 						if (headerFont != null)
 							headerFont.Dispose();
-						if (this.AllowsRowSummaries(band))
+						if (this.AllowsRowSummaries(bounds.Key))
 							TextRenderer.DrawText(e.Graphics, "\u03A3", this.Font, new Rectangle(cellBounds.Right - this.LineHeight, cellBounds.Y, this.LineHeight, cellBounds.Height), SystemColors.ControlText, flags | TextFormatFlags.HorizontalCenter);
 						continue;
 					}
@@ -1571,6 +1646,8 @@ namespace Infragistics.Win.UltraWinGrid
 						this.DrawFilterCell(e.Graphics, row, bounds.Key, cellBounds, flags);
 						continue;
 					}
+					if (this.AddMergedCell(lines, i, bounds.Key, cellBounds))
+						continue;
 					bool highlighted = rowActive || this.selected.Cells.Contains(cell);
 					// The column's value-based appearance for the cell's back and text colours (a highlighted cell takes neither).
 					Appearance valueAppearance = highlighted ? null : ValueBasedAppearance(cell);
@@ -1581,6 +1658,12 @@ namespace Infragistics.Win.UltraWinGrid
 					if (highlighted)
 						using (Brush back = new SolidBrush(rowActive ? highlightBack : SystemColors.Highlight))
 							e.Graphics.FillRectangle(back, cellBounds);
+					if (spacing > 0)
+						e.Graphics.DrawRectangle(SystemPens.ControlDark, cellBounds.X, cellBounds.Y, cellBounds.Width - 1, cellBounds.Height - 1);
+					// The last fixed column ends in the fixed cell separator.
+					if (!this.displayLayout.Override.FixedCellSeparatorColor.IsEmpty && band.Columns.Cast<UltraGridColumn>().Where(c => !c.Hidden && this.IsFixedColumn(c)).OrderBy(c => c.Header.VisiblePosition).LastOrDefault() == bounds.Key)
+						using (Pen separator = new Pen(this.displayLayout.Override.FixedCellSeparatorColor, 2))
+							e.Graphics.DrawLine(separator, cellBounds.Right - 1, cellBounds.Y, cellBounds.Right - 1, cellBounds.Bottom);
 					if (cell == this.activeCell)
 						ControlPaint.DrawFocusRectangle(e.Graphics, Rectangle.Inflate(cellBounds, -1, -1));
 					// An option set column's cells show the set's items.
@@ -1592,12 +1675,14 @@ namespace Infragistics.Win.UltraWinGrid
 					}
 					if (!filterRow && bounds.Key.Style != ColumnStyle.Button && cell.EditorResolved is CheckEditor)
 					{
-						// A check box column's cells show a check box.
-						object check = cell.Value;
+						// A check box column's cells show a check box (no wider than what shows of a cell scrolled partly off the left).
+						System.Drawing.Drawing2D.GraphicsState unclipped = e.Graphics.Save();
+						e.Graphics.IntersectClip(cellBounds);
 						if (IsOptionColumn(bounds.Key))
-							DrawOption(e.Graphics, cellBounds, check);
+							DrawOption(e.Graphics, cellBounds, this.CellCheckState(cell) == CheckState.Checked);
 						else
-						ControlPaint.DrawCheckBox(e.Graphics, cellBounds.X + 3, cellBounds.Y + (cellBounds.Height - this.GlyphSize) / 2, this.GlyphSize, this.GlyphSize, ButtonState.Flat | (check is bool && (bool)check ? ButtonState.Checked : ButtonState.Normal));
+						DrawCheckState(e.Graphics, new Rectangle(cellBounds.X + 3, cellBounds.Y + (cellBounds.Height - this.GlyphSize) / 2, this.GlyphSize, this.GlyphSize), this.CellCheckState(cell));
+						e.Graphics.Restore(unclipped);
 						continue;
 					}
 					if (bounds.Key.Style == ColumnStyle.Button)
@@ -1643,10 +1728,19 @@ namespace Infragistics.Win.UltraWinGrid
 						TextRenderer.DrawText(e.Graphics, ((int)Math.Round(fraction * 100)) + "%", this.Font, bar, SystemColors.ControlText, flags | TextFormatFlags.HorizontalCenter);
 						continue;
 					}
+					// A colour cell shows a swatch of its colour before its text.
+					if (cell.Value is Color)
+					{
+						using (Brush swatch = new SolidBrush((Color)cell.Value))
+							e.Graphics.FillRectangle(swatch, textBounds.X, textBounds.Y + (textBounds.Height - this.GlyphSize) / 2, this.GlyphSize, this.GlyphSize);
+						textBounds.X += this.GlyphSize + 3;
+						textBounds.Width -= this.GlyphSize + 3;
+					}
 					// The text in the fore colour of the cell's, else its value-based, else the column's cell appearance, else the row's (grey on the add row and rows a filter leaves out).
 					Color fore = cell.HasAppearance && !cell.Appearance.ForeColor.IsEmpty ? cell.Appearance.ForeColor
 						: valueAppearance != null && !valueAppearance.ForeColor.IsEmpty ? valueAppearance.ForeColor
-						: bounds.Key.HasCellAppearance && !bounds.Key.CellAppearance.ForeColor.IsEmpty ? bounds.Key.CellAppearance.ForeColor : this.RowColor(row, false);
+						: bounds.Key.HasCellAppearance && !bounds.Key.CellAppearance.ForeColor.IsEmpty ? bounds.Key.CellAppearance.ForeColor
+						: !this.FixedCellColor(bounds.Key, a => a.ForeColor).IsEmpty ? this.FixedCellColor(bounds.Key, a => a.ForeColor) : this.RowColor(row, false);
 					if (fore.IsEmpty)
 						fore = this.ForeColor;
 					Color errorFore = cell.HasAppearance && !cell.Appearance.ForeColor.IsEmpty ? Color.Empty : this.DataErrorColor(cell, false);
@@ -1660,16 +1754,23 @@ namespace Infragistics.Win.UltraWinGrid
 					bool inError = this.CellDataError(cell) != null;
 					if (inError)
 						textBounds.Width = Math.Max(0, DataErrorMarkRect(cellBounds).Left - textBounds.X);
-					TextRenderer.DrawText(e.Graphics, cell.Text, this.Font, textBounds, highlighted ? (rowActive ? highlightFore : SystemColors.HighlightText) : fore, cellBounds.Height > this.LineHeight && bounds.Key.CellMultiLineResolved == DefaultableBoolean.True ? (flags & ~TextFormatFlags.SingleLine) | TextFormatFlags.WordBreak : flags);
+					// The text stands where the cell's, else the column's, the band's or the layout's cell appearance puts it (right or centred).
+					HAlign align = new[] { cell.HasAppearance ? cell.Appearance : null, bounds.Key.HasCellAppearance ? bounds.Key.CellAppearance : null, band.Override.CellAppearance, this.displayLayout.Override.CellAppearance }
+						.Select(a => a == null ? HAlign.Default : a.TextHAlign).FirstOrDefault(a => a != HAlign.Default);
+					TextFormatFlags alignFlags = align == HAlign.Right ? TextFormatFlags.Right : align == HAlign.Center ? TextFormatFlags.HorizontalCenter : TextFormatFlags.Left;
+					TextRenderer.DrawText(e.Graphics, cell.Text, this.Font, textBounds, highlighted ? (rowActive ? highlightFore : SystemColors.HighlightText) : fore, (cellBounds.Height > this.LineHeight && bounds.Key.CellMultiLineResolved == DefaultableBoolean.True ? (flags & ~TextFormatFlags.SingleLine) | TextFormatFlags.WordBreak : flags) | alignFlags);
 					if (inError)
 						DrawDataErrorMark(e.Graphics, cellBounds);
 				}
 				if (row != null)
 					e.Graphics.DrawLine(SystemPens.ControlLight, this.RowIndent(band), y + headerLines * this.lineHeights[i] - 1, this.ClientSize.Width, y + headerLines * this.lineHeights[i] - 1);
 			}
+			this.DrawMergedCells(e.Graphics, flags);
 			this.DrawRowConnectors(e.Graphics, lines);
 			e.Graphics.Clip = clip;
+			this.DrawRowSelectorHeaders(e.Graphics);
 			this.DrawDataAreaFilter(e.Graphics);
+			this.DrawEmptyRows(e.Graphics, this.LineTop(lines.Count));
 			this.DrawEmptyMessage(e.Graphics, this.LineTop(lines.Count));
 			this.UpdateHorizontalScrollBar();
 			this.UpdateVerticalScrollBar(this.LinesHeight);
@@ -1763,6 +1864,31 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>A left press on a cell makes its row and the cell active, selects the cell where its band selects single cells, or its row where the layout's click selects single rows (raising BeforeSelectChange, whose cancel keeps the selection, then AfterSelectChange) and raises ClickCellButton for a button column; a left press on a column header goes to OnHeaderMouseDown.</summary>
 		protected override void OnMouseDown(MouseEventArgs e)
 		{
+			// A press shares one layout of the lines until what it does redraws the grid (OnInvalidated).
+			this.holdsLines = true;
+			try
+			{
+				this.PressMouse(e);
+			}
+			finally
+			{
+				this.holdsLines = false;
+				this.heldLines = null;
+			}
+		}
+
+		/// <summary>Whether GetLines keeps the lines it lays out in heldLines (while a press is handled).</summary>
+		private bool holdsLines;
+
+		protected override void OnInvalidated(InvalidateEventArgs e)
+		{
+			if (this.holdsLines)
+				this.heldLines = null;
+			base.OnInvalidated(e);
+		}
+
+		private void PressMouse(MouseEventArgs e)
+		{
 			this.mouseDownPoint = e.Location;
 			this.mouseActivating = true;
 			this.Focus();
@@ -1775,7 +1901,7 @@ namespace Infragistics.Win.UltraWinGrid
 				this.Invalidate();
 				return;
 			}
-			if (e.Button == MouseButtons.Left && this.OnFixedRowButtonMouseDown(e.Location))
+			if (e.Button == MouseButtons.Left && (this.OnFixedRowButtonMouseDown(e.Location) || this.OnRowSelectorTemplateMouseDown(e.Location) || this.OnRowSelectorHeaderMouseDown(e.Location) || this.OnRowSelectorMouseDown(e.Location)))
 			{
 				base.OnMouseDown(e);
 				return;
@@ -1790,7 +1916,7 @@ namespace Infragistics.Win.UltraWinGrid
 				base.OnMouseDown(e);
 				return;
 			}
-			// A left press on a sizable header edge sizes its column.
+			// A left press on a sizable header edge (or cell border) sizes its column.
 			if (e.Button == MouseButtons.Left && this.OnColumnSizingMouseDown(e.Location))
 			{
 				base.OnMouseDown(e);
@@ -1826,23 +1952,31 @@ namespace Infragistics.Win.UltraWinGrid
 				this.ActiveRow = cell.Row;
 				this.ActiveCell = cell;
 				BeforeSelectChangeEventArgs before = new BeforeSelectChangeEventArgs(typeof(UltraGridCell));
-				if ((Control.ModifierKeys & Keys.Shift) != 0 && anchor != null && anchor.Band == cell.Band && this.GetSelectTypeCell(cell.Band) != SelectType.Single
-					&& this.GetCellClickAction(cell.Column) == CellClickAction.CellSelect && !this.OnBeforeSelectChange(before))
+				bool cellRange = (Control.ModifierKeys & Keys.Shift) != 0 && anchor != null && anchor.Band == cell.Band && this.SelectsCellsByClick(cell.Column);
+				if (cellRange && !this.OnBeforeSelectChange(before))
 					this.SelectCellRange(this.cellRangeAnchor != null && this.cellRangeAnchor.Band == cell.Band ? this.cellRangeAnchor : anchor, cell);
 				else if ((Control.ModifierKeys & Keys.Shift) == 0 && this.RangeSelected(cell))
 					this.selected.Cells.Reset();
-				else if (this.GetSelectTypeCell(cell.Band) == SelectType.Single && !(this.selected.Cells.Count == 1 && this.selected.Cells[0] == cell)
+				else if ((this.GetSelectTypeCell(cell.Band) == SelectType.Single || this.GetCellClickAction(cell.Column) == CellClickAction.CellSelect) && !(this.selected.Cells.Count == 1 && this.selected.Cells[0] == cell)
 					&& !this.OnBeforeSelectChange(before))
 				{
 					this.selected.Cells.Reset();
 					this.selected.Columns.Reset();
 					this.selected.Cells.Add(cell);
 				}
-				this.SelectRowOnClick(cell.Row);
+				bool rowsByKeys = this.SelectRowOnCellClick(cell);
 				if (cell.Column.Style == ColumnStyle.Button && this.ClickCellButton != null)
 					this.ClickCellButton(this, new CellEventArgs(cell));
 				if (this.ClickCell != null)
 					this.ClickCell(this, new ClickCellEventArgs(cell));
+				// A Ctrl or Shift click that selected rows or cells edits nothing.
+				if (rowsByKeys || cellRange)
+				{
+					this.EndCellEdit(true);
+					this.Invalidate();
+					base.OnMouseDown(e);
+					return;
+				}
 				// A control container editor hosts its editing control over the clicked cell.
 				Infragistics.Win.UltraWinEditors.UltraControlContainerEditor hosting = cell.Column.EditorComponent as Infragistics.Win.UltraWinEditors.UltraControlContainerEditor;
 				Rectangle? hostBounds = this.GetCellRect(cell);
@@ -1854,9 +1988,11 @@ namespace Infragistics.Win.UltraWinGrid
 					base.OnMouseDown(e);
 					return;
 				}
-				// Where a click edits (the default), the cell goes into edit mode; a filter row cell always does.
+				// Where a click edits (the default), the cell goes into edit mode (or its band's template opens where it opens so); a filter row cell always does.
 				CellClickAction clickAction = this.GetCellClickAction(cell.Column);
-				if ((IsFilterRow(cell.Row) || clickAction == CellClickAction.Default || clickAction == CellClickAction.Edit || clickAction == CellClickAction.EditAndSelectText)
+				if ((clickAction == CellClickAction.Default || clickAction == CellClickAction.Edit || clickAction == CellClickAction.EditAndSelectText) && this.OpensRowEditTemplate(cell.Row, RowEditTemplateUIType.OnEnterEditMode))
+					cell.Row.ShowEditTemplate();
+				else if ((IsFilterRow(cell.Row) || clickAction == CellClickAction.Default || clickAction == CellClickAction.Edit || clickAction == CellClickAction.EditAndSelectText)
 					&& this.BeginCellEdit(cell, null) && this.editControl is ComboBox && this.editAutoSuggest == null)
 				{
 					// A drop-down's list drops down as the grid of its rows.
@@ -1864,6 +2000,15 @@ namespace Infragistics.Win.UltraWinGrid
 						((UltraDropDown.CellList)this.editControl).ShowList();
 					else
 						((ComboBox)this.editControl).DroppedDown = true;
+				}
+				// Edit puts the caret where the click was; EditAndSelectText keeps the whole text selected.
+				TextBox clicked = this.editCell == cell && clickAction != CellClickAction.EditAndSelectText ? this.editControl as TextBox : null;
+				if (clicked != null)
+				{
+					int at = 0;
+					while (at < clicked.Text.Length && TextRenderer.MeasureText(clicked.Text.Substring(0, at + 1), clicked.Font, Size.Empty, TextFormatFlags.NoPadding).Width <= e.X - clicked.Left - 2)
+						at++;
+					clicked.Select(at, 0);
 				}
 				this.Invalidate();
 			}
@@ -2000,7 +2145,7 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			if (!this.AllowsFiltering(column) || this.UsesFilterRow(column.Band))
 				return null;
-			int right = header.Right - (this.AllowsRowSummaries(column.Band) ? this.LineHeight : 0);
+			int right = header.Right - (this.AllowsRowSummaries(column) ? this.LineHeight : 0);
 			return new Rectangle(right - this.LineHeight + 3, header.Y + 3, this.LineHeight - 6, header.Height - 6);
 		}
 
@@ -2032,19 +2177,23 @@ namespace Infragistics.Win.UltraWinGrid
 			return row.ListObject == null && row.ParentCollection != null && !IsFilterRow(row) && !row.IsGroupByRow;
 		}
 
-		/// <summary>Rows of a band with child bands show an expansion indicator (unless the settings say never; only rows with child rows by default).</summary>
+		/// <summary>Rows show an expansion indicator where the settings say always; else rows with child rows of a shown child band (unless the settings say never).</summary>
 		private bool ShowsExpansionIndicator(UltraGridRow row)
 		{
-			if (row.ListObject == null || !this.displayLayout.Bands.Cast<UltraGridBand>().Any(b => b.ParentBand == row.Band && !b.HiddenResolved))
+			if (row.ListObject == null)
 				return false;
 			ShowExpansionIndicator show = this.BandOverride(row.Band).ExpansionIndicator != ShowExpansionIndicator.Default ? this.BandOverride(row.Band).ExpansionIndicator : this.displayLayout.Override.ExpansionIndicator;
-			return show == ShowExpansionIndicator.Always || (show != ShowExpansionIndicator.Never && row.HasChild());
+			bool childBands = this.displayLayout.ViewStyle != ViewStyle.SingleBand && this.displayLayout.Bands.Cast<UltraGridBand>().Any(b => b.ParentBand == row.Band && !b.HiddenResolved);
+			return show == ShowExpansionIndicator.Always || (childBands && show != ShowExpansionIndicator.Never && row.HasChild());
 		}
 
-		/// <summary>Where a band's cells start: indented by band depth, and by one more step for the expansion indicators when the grid shows child bands.</summary>
+		/// <summary>Where a band's cells start: indented by band depth, and by one more step for the expansion indicators when the grid shows child bands or always shows indicators (in the horizontal view, right of the parent band).</summary>
 		private int RowIndent(UltraGridBand band)
 		{
-			bool hasChildBands = this.displayLayout.Bands.Cast<UltraGridBand>().Any(b => b.ParentBand != null && !b.HiddenResolved);
+			if (band.ParentBand != null && this.ShowsBandsHorizontally)
+				return this.HorizontalBandIndent(band);
+			bool hasChildBands = (this.displayLayout.ViewStyle != ViewStyle.SingleBand && this.displayLayout.Bands.Cast<UltraGridBand>().Any(b => b.ParentBand != null && !b.HiddenResolved))
+				|| this.displayLayout.Override.ExpansionIndicator == ShowExpansionIndicator.Always || this.displayLayout.Bands.Cast<UltraGridBand>().Any(b => b.Override.ExpansionIndicator == ShowExpansionIndicator.Always);
 			return (band.Depth + (hasChildBands ? 1 : 0)) * BandIndent + this.GroupByIndent(band);
 		}
 
@@ -2068,7 +2217,7 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			List<object> lines = this.GetLines();
 			int index = RowStart(lines, this.LineIndexAt(point.Y));
-			y = this.LineTop(index);
+			y = index >= 0 ? this.LineTop(index) : 0;
 			return index >= 0 && index < lines.Count ? lines[index] : null;
 		}
 
@@ -2095,8 +2244,7 @@ namespace Infragistics.Win.UltraWinGrid
 				return this.PickOptionSetItem(cell, OptionSetOf(cell.Column), bounds.Value);
 			if (!filterCell && cell.EditorResolved is CheckEditor)
 			{
-				object value = cell.Value;
-				bool check = IsOptionColumn(cell.Column) || !(value is bool && (bool)value);
+				object check = IsOptionColumn(cell.Column) ? true : this.NextCheckValue(cell);
 				this.SetEditorValue(cell, check);
 				this.RaiseCellChange(cell);
 				this.CommitCellValue(cell, check);
@@ -2141,9 +2289,10 @@ namespace Infragistics.Win.UltraWinGrid
 				this.AttachAutoComplete(combo, cell, items);
 				control = combo;
 			}
-			else if (!filterCell && (cell.Column.Style == ColumnStyle.DropDownList || cell.Column.EditorComponent is Infragistics.Win.UltraWinEditors.UltraDateTimeEditor) && cell.Value is DateTime)
+			else if (!filterCell && (cell.Column.Style == ColumnStyle.DropDownList || (cell.Column.Style == ColumnStyle.Default && cell.Column.EditorComponent == null && cell.Column.EditorControl == null)
+				|| (cell.Column.EditorComponent ?? cell.Column.EditorControl) is DateTimePicker) && cell.Value is DateTime)
 			{
-				// A date cell of a date editor column, or whose column allows no typing, gets a date editor: its drop-down calendar picks the date; DropDownList drops typed keys.
+				// A date cell of a plain or date editor (date editor, calendar combo) column, or whose column allows no typing, gets a date editor: its drop-down calendar picks the date; DropDownList drops typed keys.
 				System.Globalization.DateTimeFormatInfo format = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat;
 				DateTimePicker picker = new Infragistics.Win.UltraWinEditors.UltraDateTimeEditor { Format = DateTimePickerFormat.Custom, CustomFormat = format.ShortDatePattern + " " + format.LongTimePattern, Value = (DateTime)cell.Value,
 					DropDownStyle = cell.Column.Style == ColumnStyle.DropDownList ? Infragistics.Win.DropDownStyle.DropDownList : Infragistics.Win.DropDownStyle.Default };
@@ -2181,6 +2330,11 @@ namespace Infragistics.Win.UltraWinGrid
 				EditorWithText textEditor = filterCell ? null : cell.EditorResolved as EditorWithText;
 				if (textEditor != null && textEditor.HostControl == null)
 					textEditor.Lend(box);
+				// The column's spell checker checks the box as it checks a text box, and a right click there shows the grid's context menu.
+				if (!filterCell && cell.Column.SpellChecker != null)
+					cell.Column.SpellChecker.SetSpellCheckerSettings(box, new Infragistics.Win.UltraWinSpellChecker.SpellCheckerSettings(true));
+				if (this.ContextMenu != null)
+					box.ContextMenu = this.ContextMenu;
 				if (filterCell)
 					box.KeyDown += this.OnFilterEditKeyDown;
 				if (filterCell && typed != null)
@@ -2214,6 +2368,12 @@ namespace Infragistics.Win.UltraWinGrid
 			this.editControl = control;
 			cell.EnterEditMode(true);
 			this.Controls.Add(control);
+			// Mono wraps a multiline box's text, given before its handle was made, at the box's first width: wrapping again takes its width.
+			if (control is TextBox && ((TextBox)control).Multiline)
+			{
+				((TextBox)control).WordWrap = false;
+				((TextBox)control).WordWrap = true;
+			}
 			control.Focus();
 			this.TypeIntoAutoComplete(typed);
 			this.editStartText = typed == null ? control.Text : null;
@@ -2758,16 +2918,15 @@ namespace Infragistics.Win.UltraWinGrid
 			this.ScrollRowIntoView(row);
 		}
 
-		/// <summary>Where a click selects rows, the row becomes the one selected row (raising BeforeSelectChange, whose cancel keeps the selection, then AfterSelectChange).</summary>
 		/// <summary>The cell a Shift+click range starts from: the cell of the last click without Shift.</summary>
 		private UltraGridCell cellRangeAnchor;
 
 		/// <summary>A click without Shift on a cell-selecting column starts a new range there; true where a range of several cells was selected (the click clears it).</summary>
 		private bool RangeSelected(UltraGridCell cell)
 		{
-			if (this.GetCellClickAction(cell.Column) != CellClickAction.CellSelect)
+			if (!this.SelectsCellsByClick(cell.Column))
 				return false;
-			this.cellRangeAnchor = cell;
+			this.cellRangeAnchor = this.cellDragAnchor = cell;
 			return this.selected.Cells.Count > 1;
 		}
 
@@ -2784,16 +2943,6 @@ namespace Infragistics.Win.UltraWinGrid
 			for (int r = Math.Min(r1, r2); r <= Math.Max(r1, r2); r++)
 				for (int c = Math.Min(c1, c2); c <= Math.Max(c1, c2); c++)
 					this.selected.Cells.Add(rows[r].Cells[columns[c]]);
-		}
-
-		private void SelectRowOnClick(UltraGridRow row)
-		{
-			if (this.displayLayout.Override.CellClickAction == CellClickAction.RowSelect && this.displayLayout.Override.SelectTypeRow == SelectType.Single && row.ListObject != null
-				&& !(this.selected.Rows.Count == 1 && this.selected.Rows[0] == row) && !this.OnBeforeSelectChange(new BeforeSelectChangeEventArgs(typeof(UltraGridRow))))
-			{
-				this.selected.Rows.Reset();
-				this.selected.Rows.Add(row);
-			}
 		}
 
 		/// <summary>Scrolls the shown grid so the row's line is in view (not while the grid is laid out yet or hidden).</summary>
@@ -2831,7 +2980,7 @@ namespace Infragistics.Win.UltraWinGrid
 			return key == Keys.Up || key == Keys.Down || key == Keys.Left || key == Keys.Right || (key == Keys.Tab && this.ActiveCellIsCheckBox) || base.IsInputKey(keyData);
 		}
 
-		/// <summary>Keys: F2 edits the active cell; up and down move the active row, left and right the active cell; Delete deletes rows.</summary>
+		/// <summary>Keys: F2 edits the active cell; up and down move the active row, left and right the active cell, the paging keys (UltraGrid.PagingKeys.cs) both; Delete deletes rows.</summary>
 		protected override void OnKeyDown(KeyEventArgs e)
 		{
 			base.OnKeyDown(e);
@@ -2849,7 +2998,7 @@ namespace Infragistics.Win.UltraWinGrid
 				this.PerformAction(this.MultiCellKey(e.KeyCode).Value);
 			else if (e.KeyCode == Keys.Delete && this.ActiveRow != null)
 				this.DeleteSelectedRows();
-			else
+			else if (!this.OnPagingKey(e.KeyCode, e.Control))
 				return;
 			e.Handled = true;
 			this.Invalidate();
@@ -2889,6 +3038,17 @@ namespace Infragistics.Win.UltraWinGrid
 			if (e.Handled || this.editControl != null || this.activeCell == null || char.IsControl(e.KeyChar) || this.GetCellClickAction(this.activeCell.Column) == CellClickAction.RowSelect)
 				return;
 			e.Handled = this.BeginCellEdit(this.activeCell, e.KeyChar.ToString());
+		}
+
+		/// <summary>A mouse press focuses the grid before OnMouseDown runs: OnGotFocus leaves the row to the press.</summary>
+		protected override void WndProc(ref Message m)
+		{
+			bool press = (m.Msg == 0x201 || m.Msg == 0x204) && !this.mouseActivating;
+			if (press)
+				this.mouseActivating = true;
+			base.WndProc(ref m);
+			if (press)
+				this.mouseActivating = false;
 		}
 
 		/// <summary>The grid gets focus with an active row: the first shown row when none is active (not when a click picks the row).</summary>

@@ -112,11 +112,28 @@ namespace Infragistics.Win.UltraWinGrid
 			{
 				if (column.Hidden && !sizeHiddenColumns)
 					continue;
-				int width = System.Windows.Forms.TextRenderer.MeasureText(column.Header.Caption ?? string.Empty, grid.Font).Width + 18 + grid.LineHeight;
-				foreach (UltraGridRow row in rows)
-					width = System.Math.Max(width, System.Windows.Forms.TextRenderer.MeasureText(row.Cells[column].Text ?? string.Empty, grid.Font).Width + 8);
-				column.Width = width;
+				AutoResizeColumn(grid, column, rows);
 			}
+		}
+
+		/// <summary>Makes the column as wide as its caption (with room for the header's buttons) and its cells' texts in the rows.</summary>
+		internal static void AutoResizeColumn(UltraGrid grid, UltraGridColumn column, System.Collections.Generic.List<UltraGridRow> rows)
+		{
+			int width = System.Windows.Forms.TextRenderer.MeasureText(column.Header.Caption ?? string.Empty, grid.Font).Width + 18 + grid.LineHeight;
+			foreach (UltraGridRow row in rows)
+				width = System.Math.Max(width, System.Windows.Forms.TextRenderer.MeasureText(row.Cells[column].Text ?? string.Empty, grid.Font).Width + 8);
+			column.Width = System.Math.Max(width, grid.OptionSetWidth(column));
+		}
+
+		/// <summary>Sizes the one column as PerformAutoResizeColumns sizes each.</summary>
+		internal void AutoResizeColumn(UltraGridColumn column)
+		{
+			UltraGrid grid = this.Layout == null ? null : this.Layout.Grid;
+			if (grid == null)
+				return;
+			System.Collections.Generic.List<UltraGridRow> rows = new System.Collections.Generic.List<UltraGridRow>();
+			this.CollectRows(grid.Rows, rows);
+			AutoResizeColumn(grid, column, rows);
 		}
 
 		private void CollectRows(RowsCollection rows, System.Collections.Generic.List<UltraGridRow> found)
@@ -282,7 +299,7 @@ namespace Infragistics.Win.UltraWinGrid
 
 		private int visiblePosition = -1;
 
-		/// <summary>The band's place among its sibling bands (by default its place in the bands collection); a change raises the grid's PropertyChanged.</summary>
+		/// <summary>The band's place among its sibling bands (by default its place in the bands collection); a change raises the grid's PropertyChanged and redraws it.</summary>
 		public int VisiblePosition
 		{
 			get
@@ -317,7 +334,10 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			UltraGrid grid = this.Layout == null ? null : this.Layout.Grid;
 			if (grid != null)
+			{
 				grid.OnPropertyChanged(new Infragistics.Shared.PropChangeInfo(this, PropertyIds.VisiblePosition));
+				grid.Invalidate();
+			}
 		}
 
 		/// <summary>Whether any band of the layout is a child of this one (visible ones only when asked).</summary>

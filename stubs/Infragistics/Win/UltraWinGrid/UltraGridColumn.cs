@@ -274,7 +274,7 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 		private EmbeddableEditorBase defaultEditor;
 
-		/// <summary>A plain stand-in: the column keeps its width.</summary>
+		/// <summary>Makes the column as wide as its caption and its cells' texts (see UltraGridBand.PerformAutoResizeColumns).</summary>
 		public void PerformAutoResize()
 		{
 			this.PerformAutoResize(PerformAutoSizeType.VisibleRows);
@@ -282,9 +282,11 @@ namespace Infragistics.Win.UltraWinGrid
 
 		public void PerformAutoResize(PerformAutoSizeType autoSizeType)
 		{
+			if (this.Band != null)
+				this.Band.AutoResizeColumn(this);
 		}
 
-		/// <summary>The text the grid shows for the value: the value list's display text, the value formatted with Format, or NullText for no value.</summary>
+		/// <summary>The text the grid shows for the value: the value list's display text, the value formatted with Format (a currency column's as currency), a colour's name or parts, or NullText for no value.</summary>
 		public string GetCellText(UltraGridRow row, object value)
 		{
 			if (value == null || value is System.DBNull)
@@ -300,8 +302,14 @@ namespace Infragistics.Win.UltraWinGrid
 			if (formattable != null && !string.IsNullOrEmpty(this.Format))
 				return formattable.ToString(this.Format, null);
 			// A currency editor column shows its amounts as currency.
-			if (formattable != null && this.EditorComponent is UltraWinEditors.UltraCurrencyEditor)
+			if (formattable != null && (this.EditorComponent is UltraWinEditors.UltraCurrencyEditor || this.Style == ColumnStyle.Currency || this.Style == ColumnStyle.CurrencyNonNegative || this.Style == ColumnStyle.CurrencyPositive))
 				return formattable.ToString("C", null);
+			// A colour shows its name, else its red, green and blue.
+			if (value is System.Drawing.Color)
+			{
+				System.Drawing.Color color = (System.Drawing.Color)value;
+				return color.IsNamedColor ? color.Name : color.R + ", " + color.G + ", " + color.B;
+			}
 			return value.ToString();
 		}
 		public ExcludeFromColumnChooser ExcludeFromColumnChooser { get; set; }

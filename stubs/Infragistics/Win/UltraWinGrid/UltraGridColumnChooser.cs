@@ -10,7 +10,8 @@ namespace Infragistics.Win.UltraWinGrid
 	/// <summary>
 	/// A checked list of the columns of the current band of the source grid (the first band when none is set): checked shows
 	/// the column, unchecked hides it. Columns excluded from the chooser are left out; a column's chooser caption is shown when
-	/// it has one. Style HiddenColumnsOnly lists only the hidden columns.
+	/// it has one. Style HiddenColumnsOnly lists only the hidden columns. The list fills again when the source grid lays out
+	/// its bound columns, and a check redraws the grid at once.
 	/// </summary>
 	public class UltraGridColumnChooser : System.Windows.Forms.UserControl, ISupportInitialize
 	{
@@ -26,15 +27,38 @@ namespace Infragistics.Win.UltraWinGrid
 			this.Controls.Add(this.list);
 			this.list.ItemCheck += (s, e) =>
 			{
-				if (!this.filling && e.Index >= 0 && e.Index < this.columns.Count)
-					this.columns[e.Index].Hidden = e.NewValue != CheckState.Checked;
+				if (this.filling || e.Index < 0 || e.Index >= this.columns.Count)
+					return;
+				this.columns[e.Index].Hidden = e.NewValue != CheckState.Checked;
+				if (this.sourceGrid != null)
+					this.sourceGrid.Invalidate();
+				// A column shown again leaves the list of hidden columns.
+				if (this.style == ColumnChooserStyle.HiddenColumnsOnly && this.IsHandleCreated)
+					this.BeginInvoke((Action)this.Fill);
 			};
 		}
 
 		public UltraGrid SourceGrid
 		{
 			get { return this.sourceGrid; }
-			set { this.sourceGrid = value; this.Fill(); }
+			set
+			{
+				if (this.sourceGrid != null)
+					this.sourceGrid.InitializeLayout -= this.OnSourceInitializeLayout;
+				this.sourceGrid = value;
+				if (value != null)
+					value.InitializeLayout += this.OnSourceInitializeLayout;
+				this.Fill();
+			}
+		}
+
+		/// <summary>The source grid's columns are bound: the list fills once the layout's other handlers have set them up.</summary>
+		private void OnSourceInitializeLayout(object sender, InitializeLayoutEventArgs e)
+		{
+			if (this.IsHandleCreated)
+				this.BeginInvoke((Action)this.Fill);
+			else
+				this.Fill();
 		}
 
 		public UltraGridBand CurrentBand
@@ -88,6 +112,8 @@ namespace Infragistics.Win.UltraWinGrid
 			finally
 			{
 				this.filling = false;
+				// Mono draws the last item added before its check: the list draws again with all the checks.
+				this.list.Invalidate();
 			}
 		}
 

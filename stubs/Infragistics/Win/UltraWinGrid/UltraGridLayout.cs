@@ -102,7 +102,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public DefaultableBoolean CaptionVisible { get { return this.captionVisible; } set { this.captionVisible = value; if (this.Grid != null) this.Grid.Invalidate(); } }
 		private DefaultableBoolean captionVisible;
 		public GroupByBox GroupByBox { get; } = new GroupByBox();
-		public EmptyRowSettings EmptyRowSettings { get; } = new EmptyRowSettings();
+		public EmptyRowSettings EmptyRowSettings { get { this.emptyRowSettings.Layout = this; return this.emptyRowSettings; } }
+		private readonly EmptyRowSettings emptyRowSettings = new EmptyRowSettings();
 		public int MaxColScrollRegions { get; set; }
 		public int MaxRowScrollRegions { get; set; }
 		public bool UseFixedHeaders { get; set; }
@@ -121,7 +122,19 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		private ViewStyleBand viewStyleBand;
-		public ViewStyle ViewStyle { get; set; }
+		/// <summary>SingleBand shows the top band's rows only (MultiBand, the default, their child rows too); setting it redraws the grid.</summary>
+		public ViewStyle ViewStyle
+		{
+			get { return this.viewStyle; }
+			set
+			{
+				this.viewStyle = value;
+				if (this.Grid != null)
+					this.Grid.Invalidate();
+			}
+		}
+
+		private ViewStyle viewStyle = ViewStyle.MultiBand;
 		/// <summary>Setting it redraws the grid's row connectors.</summary>
 		public RowConnectorStyle RowConnectorStyle
 		{
@@ -241,17 +254,18 @@ namespace Infragistics.Win.UltraWinGrid
 			return DrawUtility.CalculateBorderWidths(borderStyle).Left;
 		}
 
-		/// <summary>Writes the layout's settings to the stream as XML: the auto-fit style, the row connector style, the override's cell padding, cell spacing, row sizing and cell click action and, per band, each column's width, hidden state and position and the band's column filters.</summary>
+		/// <summary>Writes the layout's settings to the stream as XML: the auto-fit style, the row connector style, the override's cell padding, cell spacing, row sizing, cell click action and row and header appearances, the add-new box's state and appearance and, per band, its add button caption and each column's width, hidden state and position and the band's column filters.</summary>
 		public void Save(System.IO.Stream stream)
 		{
 			System.Xml.Linq.XElement root = new System.Xml.Linq.XElement("Layout", new System.Xml.Linq.XAttribute("AutoFitStyle", this.AutoFitStyle),
 				new System.Xml.Linq.XAttribute("RowConnectorStyle", this.RowConnectorStyle), new System.Xml.Linq.XAttribute("CellPadding", this.Override.CellPadding),
 				new System.Xml.Linq.XAttribute("CellSpacing", this.Override.CellSpacing), new System.Xml.Linq.XAttribute("RowSizing", this.Override.RowSizing),
-				new System.Xml.Linq.XAttribute("CellClickAction", this.Override.CellClickAction));
+				new System.Xml.Linq.XAttribute("CellClickAction", this.Override.CellClickAction), new System.Xml.Linq.XAttribute("AddNewBoxHidden", this.AddNewBox.Hidden),
+				SaveAppearance("AddNewBox", this.AddNewBox.Appearance), SaveAppearance("Row", this.Override.RowAppearance), SaveAppearance("Header", this.Override.HeaderAppearance));
 			foreach (UltraGridBand band in this.bands)
 			{
 				System.Xml.Linq.XElement bandElement = new System.Xml.Linq.XElement("Band", new System.Xml.Linq.XAttribute("Key", band.Key ?? string.Empty),
-					new System.Xml.Linq.XAttribute("CardView", band.CardView), new System.Xml.Linq.XAttribute("CardStyle", band.CardSettings.Style));
+					new System.Xml.Linq.XAttribute("CardView", band.CardView), new System.Xml.Linq.XAttribute("CardStyle", band.CardSettings.Style), new System.Xml.Linq.XAttribute("AddButtonCaption", band.AddButtonCaption ?? string.Empty));
 				foreach (UltraGridColumn column in band.Columns)
 					bandElement.Add(new System.Xml.Linq.XElement("Column", new System.Xml.Linq.XAttribute("Key", column.Key),
 						new System.Xml.Linq.XAttribute("Width", column.Width), new System.Xml.Linq.XAttribute("Hidden", column.Hidden),
@@ -300,6 +314,13 @@ namespace Infragistics.Win.UltraWinGrid
 				this.Override.RowSizing = (RowSizing)Enum.Parse(typeof(RowSizing), (string)root.Attribute("RowSizing"));
 				this.Override.CellClickAction = (CellClickAction)Enum.Parse(typeof(CellClickAction), (string)root.Attribute("CellClickAction"));
 			}
+			if (root.Attribute("AddNewBoxHidden") != null)
+			{
+				this.AddNewBox.Hidden = (bool)root.Attribute("AddNewBoxHidden");
+				LoadAppearance(root.Element("AddNewBox"), this.AddNewBox.Appearance);
+				LoadAppearance(root.Element("Row"), this.Override.RowAppearance);
+				LoadAppearance(root.Element("Header"), this.Override.HeaderAppearance);
+			}
 			foreach (System.Xml.Linq.XElement bandElement in root.Elements("Band"))
 				foreach (UltraGridBand band in this.bands)
 				{
@@ -311,6 +332,8 @@ namespace Infragistics.Win.UltraWinGrid
 						band.CardSettings.Style = (CardStyle)Enum.Parse(typeof(CardStyle), (string)bandElement.Attribute("CardStyle"));
 					}
 					LoadColumnFilters(band, bandElement);
+					if (bandElement.Attribute("AddButtonCaption") != null)
+						band.AddButtonCaption = (string)bandElement.Attribute("AddButtonCaption") == string.Empty ? null : (string)bandElement.Attribute("AddButtonCaption");
 					foreach (System.Xml.Linq.XElement columnElement in bandElement.Elements("Column"))
 						foreach (UltraGridColumn column in band.Columns)
 							if (column.Key == (string)columnElement.Attribute("Key"))
@@ -322,6 +345,23 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 			if (this.Grid != null)
 				this.Grid.Invalidate();
+		}
+
+		/// <summary>An appearance's colours and alpha settings.</summary>
+		private static System.Xml.Linq.XElement SaveAppearance(string name, Appearance appearance)
+		{
+			return new System.Xml.Linq.XElement(name, new System.Xml.Linq.XAttribute("BackColor", appearance.BackColor.ToArgb()), new System.Xml.Linq.XAttribute("BackColorEmpty", appearance.BackColor.IsEmpty),
+				new System.Xml.Linq.XAttribute("ForeColor", appearance.ForeColor.ToArgb()), new System.Xml.Linq.XAttribute("ForeColorEmpty", appearance.ForeColor.IsEmpty),
+				new System.Xml.Linq.XAttribute("AlphaLevel", appearance.AlphaLevel), new System.Xml.Linq.XAttribute("BackColorAlpha", appearance.BackColorAlpha), new System.Xml.Linq.XAttribute("ImageBackgroundAlpha", appearance.ImageBackgroundAlpha));
+		}
+
+		private static void LoadAppearance(System.Xml.Linq.XElement saved, Appearance appearance)
+		{
+			appearance.BackColor = (bool)saved.Attribute("BackColorEmpty") ? System.Drawing.Color.Empty : System.Drawing.Color.FromArgb((int)saved.Attribute("BackColor"));
+			appearance.ForeColor = (bool)saved.Attribute("ForeColorEmpty") ? System.Drawing.Color.Empty : System.Drawing.Color.FromArgb((int)saved.Attribute("ForeColor"));
+			appearance.AlphaLevel = (short)(int)saved.Attribute("AlphaLevel");
+			appearance.BackColorAlpha = (Alpha)Enum.Parse(typeof(Alpha), (string)saved.Attribute("BackColorAlpha"));
+			appearance.ImageBackgroundAlpha = (Alpha)Enum.Parse(typeof(Alpha), (string)saved.Attribute("ImageBackgroundAlpha"));
 		}
 
 		/// <summary>Writes the band's column filters: how they combine, and each plain condition's column, operator and operand (with its type).</summary>
@@ -369,7 +409,7 @@ namespace Infragistics.Win.UltraWinGrid
 			// The bands are shared with the copy; their sorted and group-by columns are copied as they are now.
 			clone.sortedColumnsCopy = this.sortedColumnsCopy ?? new System.Collections.Generic.List<System.Collections.Generic.List<System.Tuple<string, bool, bool>>>(
 				System.Linq.Enumerable.Select(System.Linq.Enumerable.Cast<UltraGridBand>(this.bands), b => System.Linq.Enumerable.ToList(System.Linq.Enumerable.Select(b.SortedColumns, c => System.Tuple.Create(c.Key, c.SortIndicator == SortIndicator.Descending, c.IsGroupByColumn)))));
-			// So are their row layout, column filters and columns' captions, set widths and styles, and the add-new box's state.
+			// So are their row layout, column filters and columns' captions, set widths, styles and positions, and the add-new box's state.
 			clone.bandsCopy = this.bandsCopy ?? System.Linq.Enumerable.ToList(System.Linq.Enumerable.Select(System.Linq.Enumerable.Cast<UltraGridBand>(this.bands), CopyBand));
 			clone.addNewBox = new AddNewBox { Layout = clone, Hidden = this.AddNewBox.Hidden };
 			return clone;
@@ -378,13 +418,13 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>For a copy made by Clone, each band's settings (see CopyBand) when it was made.</summary>
 		private System.Collections.Generic.List<System.Xml.Linq.XElement> bandsCopy;
 
-		/// <summary>The band's row layout switch, column filters and each column's caption, width (-1 while unset), style and button display style.</summary>
+		/// <summary>The band's row layout switch, column filters and each column's caption, width (-1 while unset), style, button display style and visible position.</summary>
 		private static System.Xml.Linq.XElement CopyBand(UltraGridBand band)
 		{
 			System.Xml.Linq.XElement copy = new System.Xml.Linq.XElement("Band", new System.Xml.Linq.XAttribute("UseRowLayout", band.UseRowLayout));
 			foreach (UltraGridColumn column in band.Columns)
 				copy.Add(new System.Xml.Linq.XElement("Column", new System.Xml.Linq.XAttribute("Key", column.Key), column.Header.Caption == null ? null : new System.Xml.Linq.XAttribute("Caption", column.Header.Caption),
-					new System.Xml.Linq.XAttribute("Width", column.WidthSet ? column.Width : -1), new System.Xml.Linq.XAttribute("Style", column.Style), new System.Xml.Linq.XAttribute("ButtonDisplayStyle", column.ButtonDisplayStyle)));
+					new System.Xml.Linq.XAttribute("Width", column.WidthSet ? column.Width : -1), new System.Xml.Linq.XAttribute("Style", column.Style), new System.Xml.Linq.XAttribute("ButtonDisplayStyle", column.ButtonDisplayStyle), new System.Xml.Linq.XAttribute("VisiblePosition", column.Header.VisiblePosition)));
 			SaveColumnFilters(band, copy);
 			return copy;
 		}
@@ -403,14 +443,18 @@ namespace Infragistics.Win.UltraWinGrid
 		private AddNewBox addNewBox;
 		public ColScrollRegionsCollection ColScrollRegions { get { return this.colScrollRegions ?? (this.colScrollRegions = new ColScrollRegionsCollection(this.Grid != null ? this.Grid.ActiveColScrollRegion : new ColScrollRegion())); } }
 		private ColScrollRegionsCollection colScrollRegions;
-		/// <summary>Takes the settings of the layout's Override (each settable value), its auto-fit style, caption visibility and add-new box's state from the other layout, and for a copy made by Clone its bands' settings.</summary>
+		/// <summary>Takes the settings of the layout's Override (each settable value, appearances as copies), its auto-fit style, caption visibility and add-new box's state from the other layout, and for a copy made by Clone its bands' settings.</summary>
 		public void Load(UltraGridLayout layout, PropertyCategories propertyCategories)
 		{
 			if (layout == null || layout.Override == this.Override)
 				return;
 			foreach (System.Reflection.PropertyInfo property in typeof(UltraGridOverride).GetProperties())
 				if (property.CanRead && property.CanWrite && property.GetIndexParameters().Length == 0)
-					property.SetValue(this.Override, property.GetValue(layout.Override, null), null);
+				{
+					// An appearance is copied, so that changing it later changes only this layout.
+					object value = property.GetValue(layout.Override, null);
+					property.SetValue(this.Override, value is Appearance ? ((Appearance)value).Clone() : value, null);
+				}
 			// A copy made by Clone puts the bands' sorted and group-by columns back as they were.
 			for (int i = 0; layout.sortedColumnsCopy != null && i < layout.sortedColumnsCopy.Count && i < this.bands.Count; i++)
 			{
@@ -440,6 +484,7 @@ namespace Infragistics.Win.UltraWinGrid
 						column.Width = (int)saved.Attribute("Width");
 					column.Style = (ColumnStyle)Enum.Parse(typeof(ColumnStyle), (string)saved.Attribute("Style"));
 					column.ButtonDisplayStyle = (ButtonDisplayStyle)Enum.Parse(typeof(ButtonDisplayStyle), (string)saved.Attribute("ButtonDisplayStyle"));
+					column.Header.SetVisiblePosition((int)saved.Attribute("VisiblePosition"));
 				}
 			}
 		}

@@ -54,7 +54,9 @@ namespace Infragistics.Win.UltraWinGrid
 		public Appearance FixedHeaderAppearance { get; set; } = new Appearance();
 		public Appearance FixedCellAppearance { get; set; } = new Appearance();
 		public System.Drawing.Color FixedCellSeparatorColor { get; set; }
-		public FixedHeaderIndicator FixedHeaderIndicator { get; set; }
+		/// <summary>Setting it redraws the grid's headers.</summary>
+		public FixedHeaderIndicator FixedHeaderIndicator { get { return this.fixedHeaderIndicator; } set { this.fixedHeaderIndicator = value; this.Repaint(); } }
+		private FixedHeaderIndicator fixedHeaderIndicator;
 		public TextOrientationInfo ColumnHeaderTextOrientation { get { return this.columnHeaderTextOrientation; } set { this.columnHeaderTextOrientation = value; this.Repaint(); } }
 		private TextOrientationInfo columnHeaderTextOrientation;
 		public TextOrientationInfo GroupHeaderTextOrientation { get; set; }
@@ -67,7 +69,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public Appearance FilteredOutCellAppearance { get; set; } = new Appearance();
 		public Appearance FilteredInRowAppearance { get; set; } = new Appearance();
 		public Appearance FilteredOutRowAppearance { get; set; } = new Appearance();
-		public RowEditTemplateUIType RowEditTemplateUIType { get; set; } = RowEditTemplateUIType.Default;
+		public RowEditTemplateUIType RowEditTemplateUIType { get { return this.rowEditTemplateUIType; } set { this.rowEditTemplateUIType = value; this.Repaint(); } }
+		private RowEditTemplateUIType rowEditTemplateUIType = RowEditTemplateUIType.Default;
 		/// <summary>The layout whose grid hears of changes to the header check box settings (set by the layout).</summary>
 		internal UltraGridLayout Layout { get; set; }
 
@@ -125,11 +128,13 @@ namespace Infragistics.Win.UltraWinGrid
 		public Appearance CardAreaAppearance { get; set; } = new Appearance();
 		public Appearance CellAppearance { get; set; } = new Appearance();
 		public Appearance SummaryValueAppearance { get; set; } = new Appearance();
-		public CellClickAction CellClickAction { get; set; }
+		public CellClickAction CellClickAction { get { return this.cellClickAction; } set { this.cellClickAction = value; this.Repaint(); } }
+		private CellClickAction cellClickAction;
 		public int CellPadding { get; set; }
 		public int MinRowHeight { get; set; }
 		public int MaxSelectedRows { get; set; }
-		public int CellSpacing { get; set; }
+		public int CellSpacing { get { return this.cellSpacing; } set { this.cellSpacing = value; this.Repaint(); } }
+		private int cellSpacing;
 		public Appearance GroupByRowAppearance { get; set; } = new Appearance();
 		public Appearance HeaderAppearance { get; set; } = new Appearance();
 		public AllowHeaderEditing AllowEditingBandHeaders { get; set; }
@@ -177,7 +182,9 @@ namespace Infragistics.Win.UltraWinGrid
 		public SupportDataErrorInfo SupportDataErrorInfo { get; set; }
 		public int DefaultRowHeight { get; set; }
 		public Appearance RowSelectorHeaderAppearance { get; set; } = new Appearance();
-		public RowSelectorHeaderStyle RowSelectorHeaderStyle { get; set; }
+		/// <summary>Setting it redraws the header over the row selectors.</summary>
+		public RowSelectorHeaderStyle RowSelectorHeaderStyle { get { return this.rowSelectorHeaderStyle; } set { this.rowSelectorHeaderStyle = value; this.Repaint(); } }
+		private RowSelectorHeaderStyle rowSelectorHeaderStyle;
 		public RowSelectorNumberStyle RowSelectorNumberStyle { get { return this.rowSelectorNumberStyle; } set { this.rowSelectorNumberStyle = value; this.Repaint(); } }
 		private RowSelectorNumberStyle rowSelectorNumberStyle;
 		public Appearance CardCaptionAppearance { get; set; } = new Appearance();

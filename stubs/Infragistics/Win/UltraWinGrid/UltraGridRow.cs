@@ -64,7 +64,7 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 		}
 
-		/// <summary>The row's child rows, one collection per child band of its band; rows made here get InitializeRow.</summary>
+		/// <summary>The row's child rows, one collection per child band of its band in the bands' VisiblePosition order; rows made here get InitializeRow.</summary>
 		internal IEnumerable<RowsCollection> ChildRowsCollections
 		{
 			get
@@ -74,7 +74,7 @@ namespace Infragistics.Win.UltraWinGrid
 					all.Add(((UltraGridGroupByRow)this).Rows);
 				if (this.ListObject == null)
 					return all;
-				foreach (UltraGridBand childBand in this.Grid.DisplayLayout.Bands)
+				foreach (UltraGridBand childBand in System.Linq.Enumerable.OrderBy(System.Linq.Enumerable.Cast<UltraGridBand>(this.Grid.DisplayLayout.Bands), b => b.VisiblePosition))
 				{
 					if (childBand.ParentBand != this.Band)
 						continue;
@@ -427,8 +427,10 @@ namespace Infragistics.Win.UltraWinGrid
 		public int RowSpacingAfter { get; set; }
 		public int RowSpacingBefore { get; set; }
 		public object Tag { get; set; }
-		public Appearance RowSelectorAppearance { get; set; } = new Appearance();
-		public Appearance PreviewAppearance { get; set; } = new Appearance();
+		public Appearance RowSelectorAppearance { get { return this.rowSelectorAppearance ?? (this.rowSelectorAppearance = new Appearance()); } set { this.rowSelectorAppearance = value; } }
+		private Appearance rowSelectorAppearance;
+		public Appearance PreviewAppearance { get { return this.previewAppearance ?? (this.previewAppearance = new Appearance()); } set { this.previewAppearance = value; } }
+		private Appearance previewAppearance;
 		/// <summary>Whether printing starts a new page at this row (kept).</summary>
 		public bool StartsNewPrintedPage { get; set; }
 

@@ -46,8 +46,9 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 				this.ChildElements.Add(rowElement);
 			}
-			// Row selectors and preview lines.
+			// Row selectors, their headers and preview lines.
 			grid.AddRowPartElements(this);
+			grid.AddRowSelectorHeaderElements(this);
 			// A group-by row element for each group-by row in view.
 			grid.AddGroupByRowElements(this);
 		}

@@ -30,6 +30,12 @@ namespace Infragistics.Win.UltraWinSchedule
 			return null;
 		}
 
+		/// <summary>The date and time a drag at the point goes to (DateTimeFromPoint's).</summary>
+		protected virtual System.DateTime? DragTimeFromPoint(System.Drawing.Point point)
+		{
+			return this.DateTimeFromPoint(point);
+		}
+
 		/// <summary>The appointment drawn at the point (null in this base); atEndEdge tells the point is on its end edge, where a drag resizes it.</summary>
 		protected virtual Appointment AppointmentFromPoint(System.Drawing.Point point, out bool atEndEdge)
 		{
@@ -94,10 +100,11 @@ namespace Infragistics.Win.UltraWinSchedule
 					return;
 				}
 			}
-			System.DateTime? from = this.DateTimeFromPoint(this.gesturePoint), to = this.DateTimeFromPoint(e.Location);
+			System.DateTime? from = this.DragTimeFromPoint(this.gesturePoint), to = this.DragTimeFromPoint(e.Location);
 			if (from == null || to == null)
 				return;
-			System.TimeSpan delta = to.Value - from.Value;
+			// An all-day event moves by whole days.
+			System.TimeSpan delta = appointment.AllDayEvent ? to.Value.Date - from.Value.Date : to.Value - from.Value;
 			Owner owner = this.gestureResize || this.lastDrag == null || !this.lastDrag.AllowOwnerChange ? null : this.OwnerFromPoint(e.Location);
 			string ownerKey = owner == null ? this.gestureOwnerKey : owner.Key;
 			System.DateTime start = this.gestureResize ? this.gestureStart : this.gestureStart + delta;
@@ -134,13 +141,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			string ownerKey = appointment.OwnerKey;
 			bool done = this.RaiseGesture(AppointmentDragPhase.Ending);
 			if (!done || this.gestureCopy)
-			{
-				appointment.StartDateTime = this.gestureStart;
-				appointment.EndDateTime = this.gestureEnd;
-				appointment.OwnerKey = this.gestureOwnerKey;
-				if (this.gestureVariance)
-					appointment.RecurringAppointmentRoot.Recurrence.Variances.Remove(appointment);
-			}
+				this.PutBack(appointment);
 			if (done && this.gestureCopy)
 			{
 				Appointment copy = new Appointment(start, end) { Subject = appointment.Subject, Description = appointment.Description, Location = appointment.Location, AllDayEvent = appointment.AllDayEvent, OwnerKey = ownerKey };
@@ -164,11 +165,36 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.Invalidate();
 		}
 
-		/// <summary>Delete removes the selected appointments from the calendar; for an occurrence the user chooses between the
-		/// series and the occurrence alone (which is then removed from its series).</summary>
+		/// <summary>Puts the gesture's appointment back where the gesture found it.</summary>
+		private void PutBack(Appointment appointment)
+		{
+			appointment.StartDateTime = this.gestureStart;
+			appointment.EndDateTime = this.gestureEnd;
+			appointment.OwnerKey = this.gestureOwnerKey;
+			if (this.gestureVariance)
+				appointment.RecurringAppointmentRoot.Recurrence.Variances.Remove(appointment);
+		}
+
+		/// <summary>Escape reaches the control during a drag or resize.</summary>
+		protected override bool IsInputKey(System.Windows.Forms.Keys keyData)
+		{
+			return (keyData == System.Windows.Forms.Keys.Escape && this.gestureAppointment != null) || base.IsInputKey(keyData);
+		}
+
+		/// <summary>Escape during a drag or resize cancels it (the appointment goes back). Delete removes the selected appointments from the
+		/// calendar; for an occurrence the user chooses between the series and the occurrence alone (which is then removed from its series).</summary>
 		protected override void OnKeyDown(System.Windows.Forms.KeyEventArgs e)
 		{
 			base.OnKeyDown(e);
+			if (!e.Handled && e.KeyCode == System.Windows.Forms.Keys.Escape && this.gestureAppointment != null)
+			{
+				if (this.gestureStarted)
+					this.PutBack(this.gestureAppointment);
+				this.gestureAppointment = null;
+				e.Handled = true;
+				this.Invalidate();
+				return;
+			}
 			if (e.Handled || e.KeyCode != System.Windows.Forms.Keys.Delete || this.CalendarInfo == null || this.CalendarInfo.SelectedAppointments.Count == 0)
 				return;
 			foreach (Appointment appointment in new System.Collections.Generic.List<Appointment>(this.CalendarInfo.SelectedAppointments))

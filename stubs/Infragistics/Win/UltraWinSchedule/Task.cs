@@ -18,25 +18,36 @@ namespace Infragistics.Win.UltraWinSchedule
 		private System.DateTime startDateTime;
 		private System.TimeSpan duration;
 
-		/// <summary>The task's start; a change moves its successors as their dependencies need.</summary>
+		/// <summary>The task's start (a summary task's is its child tasks' earliest, and it moves them); a change moves its successors as their dependencies need.</summary>
 		public System.DateTime StartDateTime
 		{
-			get { return this.startDateTime; }
-			set { this.startDateTime = value; this.MoveSuccessors(); }
+			get { return this.IsSummary ? System.Linq.Enumerable.Min(this.tasks, child => child.StartDateTime) : this.startDateTime; }
+			set
+			{
+				System.TimeSpan by = value - this.StartDateTime;
+				if (this.IsSummary)
+					foreach (Task child in this.tasks)
+						child.StartDateTime += by;
+				else
+					this.startDateTime = value;
+				this.MoveSuccessors();
+			}
 		}
 
-		/// <summary>The task's length; a change moves its successors as their dependencies need.</summary>
+		/// <summary>The task's length (a summary task's reaches its child tasks' latest end); a change moves its successors as their dependencies need.</summary>
 		public System.TimeSpan Duration
 		{
-			get { return this.duration; }
+			get { return this.IsSummary ? System.Linq.Enumerable.Max(this.tasks, child => child.EndDateTime) - this.StartDateTime : this.duration; }
 			set { this.duration = value; this.MoveSuccessors(); }
 		}
 
-		/// <summary>Moves each task of the calendar that depends on this one to the earliest start its dependency type allows, where it starts sooner.</summary>
+		/// <summary>Moves each task of the calendar that depends on this one, or on a summary task holding it (whose dates are its child tasks'), to the
+		/// earliest start its dependency type allows, where it starts sooner.</summary>
 		private void MoveSuccessors()
 		{
 			if (this.CalendarInfo != null)
-				this.MoveSuccessors(this.CalendarInfo.Tasks);
+				for (Task task = this; task != null; task = task.Parent)
+					task.MoveSuccessors(this.CalendarInfo.Tasks);
 		}
 
 		private void MoveSuccessors(TasksCollection tasks)
@@ -51,18 +62,10 @@ namespace Infragistics.Win.UltraWinSchedule
 					System.DateTime earliest = type == TaskDependencyType.FinishToStart ? this.EndDateTime : type == TaskDependencyType.StartToStart ? this.StartDateTime
 						: (type == TaskDependencyType.FinishToFinish ? this.EndDateTime : this.StartDateTime) - successor.Duration;
 					if (successor.StartDateTime < earliest)
-						successor.MoveBy(earliest - successor.StartDateTime);
+						successor.StartDateTime = earliest;
 				}
 				this.MoveSuccessors(successor.Tasks);
 			}
-		}
-
-		/// <summary>Moves the task and its child tasks (a summary task's work) by the time.</summary>
-		private void MoveBy(System.TimeSpan time)
-		{
-			this.StartDateTime += time;
-			foreach (Task child in this.Tasks)
-				child.MoveBy(time);
 		}
 		public bool Milestone { get; set; }
 		public TaskConstraint Constraint { get; set; }

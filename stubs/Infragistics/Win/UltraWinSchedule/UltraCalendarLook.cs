@@ -203,6 +203,26 @@ namespace Infragistics.Win.UltraWinSchedule
 			return look;
 		}
 
+		/// <summary>The looks' appearances of the date's day, the general first: the days', its year's, its month's (of each year, then of its year), its
+		/// week's (of each year, then of its year), its day of the week's, of the month's and of the year's, and the date's own.</summary>
+		internal AppearanceBase[] DayAppearances(System.DateTime date, Week week)
+		{
+			DayLook dateLook = this.GetDayLook(date, false);
+			return new AppearanceBase[] { this.DayAppearance, this.GetYearLook(date.Year).Appearance, this.MonthsOfYearLook[date.Month].Appearance, this.GetMonthLook(date.Month, date.Year).Appearance,
+				this.WeeksOfYearLook[week.WeekNumber].DayAppearance, this.GetWeekLook(week.WeekNumber, week.Year.YearNumber).DayAppearance, this.DaysOfWeekLook[date.DayOfWeek].Appearance,
+				this.DaysOfMonthLook[date.Day].Appearance, this.DaysOfYearLook[date.Month, date.Day].Appearance, dateLook == null ? null : dateLook.Appearance };
+		}
+
+		/// <summary>The fore colour of the last of the appearances that sets one (empty where none does).</summary>
+		internal static System.Drawing.Color ForeColorOf(System.Collections.Generic.IEnumerable<AppearanceBase> appearances)
+		{
+			System.Drawing.Color color = System.Drawing.Color.Empty;
+			foreach (AppearanceBase appearance in appearances)
+				if (appearance != null && !appearance.ForeColor.IsEmpty)
+					color = appearance.ForeColor;
+			return color;
+		}
+
 		/// <summary>The look of the week (made on first use).</summary>
 		public WeekLook GetWeekLook(int weekNumber, int year)
 		{

@@ -64,6 +64,23 @@ namespace Infragistics.Win.UltraWinSchedule
 			return events;
 		}
 
+		/// <summary>The all-day events shown in the all-day event area, each with its box: a line each in its day's and owner's column, from the scrolled line on.</summary>
+		private System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>> AllDayLayout()
+		{
+			System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>> layout = new System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>>();
+			VisibleDaysCollection days = this.VisibleDays;
+			System.Collections.Generic.List<Owner> owners = this.ShownOwners();
+			int width = System.Math.Max(1, (this.SlotsRight - DescriptorWidth) / System.Math.Max(1, days.Count * owners.Count)), area = this.AllDayAreaHeight;
+			for (int column = 0; column < days.Count * owners.Count; column++)
+			{
+				System.Collections.Generic.List<Appointment> events = this.AllDayEvents(days[column / owners.Count].Date, owners[column % owners.Count].Key);
+				for (int i = this.allDayScroll; i < events.Count && (i - this.allDayScroll) * AllDayLineHeight < area; i++)
+					layout.Add(new System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>(events[i],
+						new System.Drawing.Rectangle(DescriptorWidth + column * width + 2, HeaderHeight + 1 + (i - this.allDayScroll) * AllDayLineHeight, width - 5, AllDayLineHeight - 2)));
+			}
+			return layout;
+		}
+
 		/// <summary>The most all-day events a column has.</summary>
 		private int AllDayLines
 		{
@@ -206,7 +223,15 @@ namespace Infragistics.Win.UltraWinSchedule
 		public bool AutoAppointmentCreate { get; set; } = true;
 		public string CurrentTimeZoneLabel { get; set; }
 		public string AdditionalTimeZoneLabel { get; set; }
-		public bool AdditionalTimeZoneVisible { get; set; }
+		private bool additionalTimeZoneVisible;
+
+		/// <summary>Whether a second time column, the additional time zone's (UTC: the stand-in is given no other zone), stands left of the
+		/// current zone's; a change draws the view again.</summary>
+		public bool AdditionalTimeZoneVisible
+		{
+			get { return this.additionalTimeZoneVisible; }
+			set { this.additionalTimeZoneVisible = value; this.Invalidate(); }
+		}
 		public TimeSlotDescriptorLabelStyle TimeSlotDescriptorLabelStyle { get; set; }
 
 		/// <summary>The day's time slots.</summary>
@@ -400,7 +425,13 @@ namespace Infragistics.Win.UltraWinSchedule
 		void Infragistics.Shared.ISelectionManager.OnDragMove(ref Infragistics.Win.MouseMessageInfo msginfo) { }
 		void Infragistics.Shared.ISelectionManager.OnDragEnd(bool cancelled) { }
 
-		private const int DescriptorWidth = 50;
+		private const int TimeColumnWidth = 50;
+
+		/// <summary>The width of the time columns left of the slots (two with the additional time zone).</summary>
+		private int DescriptorWidth
+		{
+			get { return this.additionalTimeZoneVisible ? 2 * TimeColumnWidth : TimeColumnWidth; }
+		}
 
 		// A time slot's and the day headers' heights (half as high again under touch metrics).
 		private int SlotHeight { get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 18); } }
@@ -602,6 +633,15 @@ namespace Infragistics.Win.UltraWinSchedule
 			return this.SlotTimeFromPoint(point);
 		}
 
+		/// <summary>In the all-day event area a drag goes to the column's day (an all-day event is dragged by days).</summary>
+		protected override System.DateTime? DragTimeFromPoint(System.Drawing.Point point)
+		{
+			int columns = this.VisibleDays.Count * this.ShownOwners().Count;
+			if (point.Y >= HeaderHeight && point.Y < this.SlotsTop && point.X >= DescriptorWidth && point.X < this.SlotsRight && columns > 0)
+				return this.VisibleDays[System.Math.Min(columns - 1, (point.X - DescriptorWidth) / System.Math.Max(1, (this.SlotsRight - DescriptorWidth) / columns)) / this.ShownOwners().Count].Date;
+			return this.SlotTimeFromPoint(point);
+		}
+
 		/// <summary>The appointments (not all-day) shown in the columns, each with its bounds: in its day's and owner's column,
 		/// from its start to its end (within the day), overlapping ones side by side.</summary>
 		private System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>> AppointmentLayout()
@@ -650,12 +690,17 @@ namespace Infragistics.Win.UltraWinSchedule
 			return layout;
 		}
 
-		/// <summary>The appointment drawn at the point (the last drawn on top); its bottom edge resizes it.</summary>
+		/// <summary>The appointment drawn at the point (the last drawn on top), an all-day event above the slots; a timed one's bottom edge resizes it.</summary>
 		protected override Appointment AppointmentFromPoint(System.Drawing.Point point, out bool atEndEdge)
 		{
 			atEndEdge = false;
 			if (point.Y < this.SlotsTop)
+			{
+				foreach (System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle> shown in this.AllDayLayout())
+					if (shown.Value.Contains(point))
+						return shown.Key;
 				return null;
+			}
 			System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>> layout = this.AppointmentLayout();
 			for (int i = layout.Count - 1; i >= 0; i--)
 				if (layout[i].Value.Contains(point))
@@ -829,6 +874,12 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.ArrangeGroupScrolling();
 			int width = System.Math.Max(1, (this.SlotsRight - DescriptorWidth) / columns);
 			System.Drawing.Graphics g = e.Graphics;
+			// With the additional time zone shown, each time column is captioned with its zone's label over it.
+			if (this.additionalTimeZoneVisible)
+			{
+				System.Windows.Forms.TextRenderer.DrawText(g, this.AdditionalTimeZoneLabel, this.Font, new System.Drawing.Rectangle(0, 0, TimeColumnWidth, HeaderHeight), this.ForeColor, System.Windows.Forms.TextFormatFlags.VerticalCenter);
+				System.Windows.Forms.TextRenderer.DrawText(g, this.CurrentTimeZoneLabel, this.Font, new System.Drawing.Rectangle(TimeColumnWidth, 0, TimeColumnWidth, HeaderHeight), this.ForeColor, System.Windows.Forms.TextFormatFlags.VerticalCenter);
+			}
 			for (int column = 0; column < days.Count * owners.Count; column++)
 			{
 				VisibleDay day = days[column / owners.Count];
@@ -857,16 +908,15 @@ namespace Infragistics.Win.UltraWinSchedule
 			bool scrolls = this.AllDayScrolls(out bar), buttons = scrolls && !bar;
 			System.Drawing.Region clip = g.Clip;
 			g.SetClip(new System.Drawing.Rectangle(DescriptorWidth, HeaderHeight, this.ClientSize.Width - DescriptorWidth - (scrolls ? ScrollWidth : 0), area));
-			for (int column = 0; column < days.Count * owners.Count; column++)
+			foreach (System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle> shown in this.AllDayLayout())
 			{
-				System.Collections.Generic.List<Appointment> events = this.AllDayEvents(days[column / owners.Count].Date, owners[column % owners.Count].Key);
-				for (int i = this.allDayScroll; i < events.Count; i++)
-				{
-					System.Drawing.Rectangle box = new System.Drawing.Rectangle(DescriptorWidth + column * width + 2, HeaderHeight + 1 + (i - this.allDayScroll) * AllDayLineHeight, width - 5, AllDayLineHeight - 2);
-					g.FillRectangle(System.Drawing.Brushes.LightSteelBlue, box);
-					g.DrawRectangle(System.Drawing.Pens.SteelBlue, box.X, box.Y, box.Width - 1, box.Height - 1);
-					System.Windows.Forms.TextRenderer.DrawText(g, events[i].Subject, this.Font, box, System.Drawing.Color.Black, System.Windows.Forms.TextFormatFlags.EndEllipsis | System.Windows.Forms.TextFormatFlags.VerticalCenter);
-				}
+				System.Drawing.Rectangle box = shown.Value;
+				bool selected = this.CalendarInfo.SelectedAppointments.Contains(shown.Key);
+				System.Drawing.Color fill = selected && this.CalendarLook.SelectedAppointmentAppearance.BackColor != System.Drawing.Color.Empty ? this.CalendarLook.SelectedAppointmentAppearance.BackColor : System.Drawing.Color.LightSteelBlue;
+				using (System.Drawing.SolidBrush brush = new System.Drawing.SolidBrush(fill))
+					g.FillRectangle(brush, box);
+				g.DrawRectangle(selected ? System.Drawing.Pens.Black : System.Drawing.Pens.SteelBlue, box.X, box.Y, box.Width - 1, box.Height - 1);
+				System.Windows.Forms.TextRenderer.DrawText(g, shown.Key.Subject, this.Font, box, System.Drawing.Color.Black, System.Windows.Forms.TextFormatFlags.EndEllipsis | System.Windows.Forms.TextFormatFlags.VerticalCenter);
 			}
 			g.Clip = clip;
 			if (buttons)
@@ -879,7 +929,9 @@ namespace Infragistics.Win.UltraWinSchedule
 			for (int slot = top, y = this.SlotsTop; slot < this.TimeSlots.Count && y < this.ClientSize.Height; slot++, y += SlotHeight)
 			{
 				System.TimeSpan start = this.TimeSlots[slot].StartTime.TimeOfDay;
-				System.Windows.Forms.TextRenderer.DrawText(g, System.DateTime.Today.Add(start).ToShortTimeString(), this.Font, new System.Drawing.Rectangle(0, y, DescriptorWidth, SlotHeight), this.ForeColor);
+				if (this.additionalTimeZoneVisible)
+					System.Windows.Forms.TextRenderer.DrawText(g, System.DateTime.Today.Add(start).ToUniversalTime().ToShortTimeString(), this.Font, new System.Drawing.Rectangle(0, y, TimeColumnWidth, SlotHeight), this.ForeColor);
+				System.Windows.Forms.TextRenderer.DrawText(g, System.DateTime.Today.Add(start).ToShortTimeString(), this.Font, new System.Drawing.Rectangle(DescriptorWidth - TimeColumnWidth, y, TimeColumnWidth, SlotHeight), this.ForeColor);
 				for (int column = 0; column < days.Count * owners.Count; column++)
 				{
 					System.Drawing.Rectangle cell = new System.Drawing.Rectangle(DescriptorWidth + column * width, y, width - 1, SlotHeight - 1);
@@ -904,8 +956,9 @@ namespace Infragistics.Win.UltraWinSchedule
 			{
 				System.Drawing.Rectangle box = shown.Value;
 				bool selected = this.CalendarInfo.SelectedAppointments.Contains(shown.Key);
-				// A selected appointment takes the look's selected appointment back colour where one is set.
-				System.Drawing.Color fill = selected && this.CalendarLook.SelectedAppointmentAppearance.BackColor != System.Drawing.Color.Empty ? this.CalendarLook.SelectedAppointmentAppearance.BackColor : System.Drawing.Color.LightSteelBlue;
+				// A selected appointment takes the look's selected appointment back colour where one is set, else its own (a category's).
+				System.Drawing.Color fill = selected && this.CalendarLook.SelectedAppointmentAppearance.BackColor != System.Drawing.Color.Empty ? this.CalendarLook.SelectedAppointmentAppearance.BackColor
+					: !shown.Key.Appearance.BackColor.IsEmpty ? shown.Key.Appearance.BackColor : System.Drawing.Color.LightSteelBlue;
 				using (System.Drawing.SolidBrush brush = new System.Drawing.SolidBrush(fill))
 					g.FillRectangle(brush, box);
 				g.DrawRectangle(selected ? System.Drawing.Pens.Black : System.Drawing.Pens.SteelBlue, box.X, box.Y, box.Width - 1, box.Height - 1);

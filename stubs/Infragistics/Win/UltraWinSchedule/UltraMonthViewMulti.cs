@@ -358,10 +358,15 @@ namespace Infragistics.Win.UltraWinSchedule
 				{
 					MonthViewMulti.DayUIElement day = element as MonthViewMulti.DayUIElement;
 					this.FillWith(g, text.Rect, element is MonthViewMulti.MonthUIElement ? calendarLook.MonthHeaderAppearance : element is MonthViewMulti.WeekUIElement ? calendarLook.WeekHeaderAppearance : null);
+					// A day takes the looks' day appearances, the general first (the trailing or today's over them); the last fore colour set draws its number.
+					System.Drawing.Color fore = System.Drawing.Color.Empty;
 					if (day != null)
 					{
-						this.FillWith(g, day.Rect, calendarLook.DayAppearance);
-						this.FillWith(g, day.Rect, day.IsTrailingDay ? calendarLook.TrailingDayAppearance : day.Date == System.DateTime.Today ? calendarLook.TodayAppearance : null);
+						System.Collections.Generic.List<AppearanceBase> dayAppearances = new System.Collections.Generic.List<AppearanceBase>(calendarLook.DayAppearances(day.Date, day.Day.Week));
+						dayAppearances.Add(day.IsTrailingDay ? calendarLook.TrailingDayAppearance : day.Date == System.DateTime.Today ? calendarLook.TodayAppearance : null);
+						foreach (AppearanceBase appearance in dayAppearances)
+							this.FillWith(g, day.Rect, appearance as Appearance);
+						fore = UltraCalendarLook.ForeColorOf(dayAppearances);
 					}
 					// A day is offered to the draw filter first; the colours it sets fill the day and draw its number.
 					AppearanceData look = new AppearanceData();
@@ -375,7 +380,7 @@ namespace Infragistics.Win.UltraWinSchedule
 						this.FillWith(g, day.Rect, calendarLook.SelectedDayAppearance);
 					}
 					bool grey = day != null && (day.IsTrailingDay || !day.Day.EnabledResolved);
-					System.Windows.Forms.TextRenderer.DrawText(g, text.Text, font, text.Rect, grey ? System.Drawing.SystemColors.GrayText : day != null && !day.IsTrailingDay && this.IsSelected(day.Day) ? System.Drawing.SystemColors.HighlightText : !look.ForeColor.IsEmpty ? look.ForeColor : this.ForeColor,
+					System.Windows.Forms.TextRenderer.DrawText(g, text.Text, font, text.Rect, grey ? System.Drawing.SystemColors.GrayText : day != null && !day.IsTrailingDay && this.IsSelected(day.Day) ? System.Drawing.SystemColors.HighlightText : !look.ForeColor.IsEmpty ? look.ForeColor : !fore.IsEmpty ? fore : this.ForeColor,
 						System.Windows.Forms.TextFormatFlags.HorizontalCenter | System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.SingleLine);
 				}
 				this.Paint(g, child, font);

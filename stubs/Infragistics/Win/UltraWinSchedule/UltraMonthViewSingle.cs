@@ -11,7 +11,30 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.VisibleWeeks = 0;
 		}
 		public WeekendDisplayStyleEnum WeekendDisplayStyle { get; set; }
-		public WeekHeaderDisplayStyle WeekHeaderDisplayStyle { get; set; }
+		private WeekHeaderDisplayStyle weekHeaderDisplayStyle;
+
+		/// <summary>Which headers the weeks show left of their days; a change draws the view again.</summary>
+		public WeekHeaderDisplayStyle WeekHeaderDisplayStyle
+		{
+			get { return this.weekHeaderDisplayStyle; }
+			set { this.weekHeaderDisplayStyle = value; this.Invalidate(); }
+		}
+
+		/// <summary>The week's header: its first and last days, its first day only (AbbreviatedName), or its month and number.</summary>
+		internal override string WeekHeaderText(Week week)
+		{
+			switch (this.weekHeaderDisplayStyle)
+			{
+				case WeekHeaderDisplayStyle.None:
+					return null;
+				case WeekHeaderDisplayStyle.AbbreviatedName:
+					return week.FirstDate.ToString("MMM d");
+				case WeekHeaderDisplayStyle.MonthAndWeekNumber:
+					return week.FirstDate.ToString("MMM") + " " + week.WeekNumber;
+				default:
+					return week.FirstDate.ToString("MMM d") + " - " + week.LastDate.ToString("MMM d");
+			}
+		}
 
 		public MonthViewSingle.UltraMonthViewSingleState CurrentState
 		{

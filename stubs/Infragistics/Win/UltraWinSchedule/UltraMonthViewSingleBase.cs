@@ -239,14 +239,25 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		private System.Drawing.Size CellSize
 		{
-			get { return new System.Drawing.Size(System.Math.Max(1, this.ClientSize.Width / 7), System.Math.Max(1, (this.ClientSize.Height - HeaderHeight) / this.WeeksShown)); }
+			get { return new System.Drawing.Size(System.Math.Max(1, (this.ClientSize.Width - this.WeekHeaderWidth) / 7), System.Math.Max(1, (this.ClientSize.Height - HeaderHeight) / this.WeeksShown)); }
+		}
+
+		/// <summary>The text of the week's header, left of its days (null in this base: no week headers).</summary>
+		internal virtual string WeekHeaderText(Week week)
+		{
+			return null;
+		}
+
+		private int WeekHeaderWidth
+		{
+			get { return this.WeekHeaderText(new Week(this.FirstShownDate)) == null ? 0 : Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 20); }
 		}
 
 		/// <summary>The row (-1 for the header row) and column at the point, or false outside the grid.</summary>
 		private bool HitCell(int x, int y, out int row, out int column)
 		{
 			System.Drawing.Size cell = this.CellSize;
-			column = x < 0 ? -1 : x / cell.Width;
+			column = x < this.WeekHeaderWidth ? -1 : (x - this.WeekHeaderWidth) / cell.Width;
 			row = y < HeaderHeight ? -1 : (y - HeaderHeight) / cell.Height;
 			return y >= 0 && column >= 0 && column < 7 && row < this.WeeksShown;
 		}
@@ -322,11 +333,12 @@ namespace Infragistics.Win.UltraWinSchedule
 			System.Drawing.Graphics g = e.Graphics;
 			System.Windows.Forms.TextFormatFlags flags = System.Windows.Forms.TextFormatFlags.Left | System.Windows.Forms.TextFormatFlags.SingleLine | System.Windows.Forms.TextFormatFlags.EndEllipsis;
 			UltraCalendarLook look = this.CalendarLook;
+			int left = this.WeekHeaderWidth;
 			// The control's own appearance (its back colour, background picture) under the days.
 			this.FillWith(g, this.ClientRectangle, this.Appearance);
 			for (int column = 0; column < 7; column++)
 			{
-				System.Drawing.Rectangle header = new System.Drawing.Rectangle(column * cell.Width, 0, cell.Width, HeaderHeight);
+				System.Drawing.Rectangle header = new System.Drawing.Rectangle(left + column * cell.Width, 0, cell.Width, HeaderHeight);
 				g.FillRectangle(System.Drawing.SystemBrushes.Control, header);
 				this.FillWith(g, header, look.DayOfWeekHeaderAppearance);
 				this.FillWith(g, header, look.DaysOfWeekLook[this.FirstShownDate.AddDays(column).DayOfWeek].HeaderAppearance);
@@ -334,10 +346,29 @@ namespace Infragistics.Win.UltraWinSchedule
 			}
 			for (int row = 0; row < this.WeeksShown; row++)
 			{
+				// Each week's header (where shown) reads up its strip left of the days, in the look's week header appearance and the week's.
+				Week week = new Week(this.FirstShownDate.AddDays(row * 7));
+				if (left > 0)
+				{
+					System.Drawing.Rectangle strip = new System.Drawing.Rectangle(0, HeaderHeight + row * cell.Height, left, cell.Height);
+					Appearance[] stripAppearances = { look.WeekHeaderAppearance, look.WeeksOfYearLook[week.WeekNumber].HeaderAppearance, look.GetWeekLook(week.WeekNumber, week.Year.YearNumber).HeaderAppearance };
+					System.Drawing.Color stripFore = UltraCalendarLook.ForeColorOf(stripAppearances);
+					g.FillRectangle(System.Drawing.SystemBrushes.Control, strip);
+					foreach (Appearance appearance in stripAppearances)
+						this.FillWith(g, strip, appearance);
+					g.DrawRectangle(System.Drawing.SystemPens.ControlDark, strip.X, strip.Y, strip.Width - 1, strip.Height - 1);
+					System.Drawing.Drawing2D.GraphicsState state = g.Save();
+					g.TranslateTransform(strip.Left, strip.Bottom);
+					g.RotateTransform(-90);
+					using (System.Drawing.StringFormat format = new System.Drawing.StringFormat { Alignment = System.Drawing.StringAlignment.Center, LineAlignment = System.Drawing.StringAlignment.Center, Trimming = System.Drawing.StringTrimming.EllipsisCharacter })
+					using (System.Drawing.SolidBrush brush = new System.Drawing.SolidBrush(stripFore.IsEmpty ? this.ForeColor : stripFore))
+						g.DrawString(this.WeekHeaderText(week), this.Font, brush, new System.Drawing.RectangleF(0, 0, strip.Height, strip.Width), format);
+					g.Restore(state);
+				}
 				for (int column = 0; column < 7; column++)
 				{
 					System.DateTime date = this.FirstShownDate.AddDays(row * 7 + column);
-					System.Drawing.Rectangle bounds = new System.Drawing.Rectangle(column * cell.Width, HeaderHeight + row * cell.Height, cell.Width, cell.Height);
+					System.Drawing.Rectangle bounds = new System.Drawing.Rectangle(left + column * cell.Width, HeaderHeight + row * cell.Height, cell.Width, cell.Height);
 					// The day's element and its day number's are offered to the draw filter first; the colours it sets fill them and draw their text.
 					UIElement day = this is UltraWeekView ? (UIElement)new WeekView.DayUIElement(null, date) { Rect = bounds } : new MonthViewSingle.DayUIElement(null, date) { Rect = bounds };
 					UIElement number = this is UltraWeekView ? (UIElement)new WeekView.DayNumberUIElement(day) : new MonthViewSingle.DayNumberUIElement(day);
@@ -345,15 +376,16 @@ namespace Infragistics.Win.UltraWinSchedule
 					AppearanceData dayLook = new AppearanceData(), numberLook = new AppearanceData();
 					if (this.FilterDraw(day, g, DrawPhase.BeforeDrawElement, ref dayLook))
 						continue;
-					// The look's day appearance, its day of the week's, week's and date's over it (today's over them), then the draw filter's colour.
-					Week week = new Week(this.FirstShownDate.AddDays(row * 7));
+					// The looks' day appearances, the general first (today's over them), then the draw filter's colour; the last fore colour set draws the day number.
 					DayLook dateLook = look.GetDayLook(date, true);
-					this.FillWith(g, bounds, look.DayAppearance);
-					this.FillWith(g, bounds, look.DaysOfWeekLook[date.DayOfWeek].Appearance);
-					this.FillWith(g, bounds, look.GetWeekLook(week.WeekNumber, week.Year.YearNumber).DayAppearance);
-					this.FillWith(g, bounds, dateLook.Appearance as Appearance);
+					System.Collections.Generic.List<AppearanceBase> dayAppearances = new System.Collections.Generic.List<AppearanceBase>(look.DayAppearances(date, week));
 					if (date == System.DateTime.Today)
-						this.FillWith(g, bounds, look.TodayAppearance);
+						dayAppearances.Add(look.TodayAppearance);
+					foreach (AppearanceBase appearance in dayAppearances)
+						this.FillWith(g, bounds, appearance as Appearance);
+					dayAppearances.Add(look.DayHeaderAppearance);
+					dayAppearances.Add(dateLook.HeaderAppearance);
+					System.Drawing.Color numberFore = UltraCalendarLook.ForeColorOf(dayAppearances);
 					this.FillLook(g, bounds, dayLook);
 					g.DrawRectangle(System.Drawing.SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
 					bool numberDrawn = this.FilterDraw(number, g, DrawPhase.BeforeDrawElement, ref numberLook);
@@ -365,7 +397,7 @@ namespace Infragistics.Win.UltraWinSchedule
 					if (active)
 						g.FillRectangle(System.Drawing.SystemBrushes.Highlight, bounds.X + 1, bounds.Y + 1, bounds.Width - 2, LineHeight - 1);
 					if (!numberDrawn)
-						System.Windows.Forms.TextRenderer.DrawText(g, date.ToString("d"), this.Font, new System.Drawing.Rectangle(bounds.X + 2, bounds.Y, bounds.Width - 4, LineHeight), active ? System.Drawing.SystemColors.HighlightText : numberLook.ForeColor.IsEmpty ? this.ForeColor : numberLook.ForeColor, flags);
+						System.Windows.Forms.TextRenderer.DrawText(g, date.ToString("d"), this.Font, new System.Drawing.Rectangle(bounds.X + 2, bounds.Y, bounds.Width - 4, LineHeight), active ? System.Drawing.SystemColors.HighlightText : !numberLook.ForeColor.IsEmpty ? numberLook.ForeColor : numberFore.IsEmpty ? this.ForeColor : numberFore, flags);
 					System.Collections.Generic.List<object> activities = this.GetActivities(date);
 					for (int i = 0; i < activities.Count; i++)
 					{

@@ -19,7 +19,14 @@ namespace Infragistics.Win.UltraWinScrollBar
 			get { return this.viewStyle; }
 			set { this.viewStyle = value; if (this.Changed != null) this.Changed(this, EventArgs.Empty); }
 		}
-		public ScrollBarArrowStyle ScrollBarArrowStyle { get; set; }
+		private ScrollBarArrowStyle scrollBarArrowStyle;
+
+		/// <summary>Where the bars' arrow buttons are (at each end, or both at one); a change draws them again.</summary>
+		public ScrollBarArrowStyle ScrollBarArrowStyle
+		{
+			get { return this.scrollBarArrowStyle; }
+			set { this.scrollBarArrowStyle = value; if (this.Changed != null) this.Changed(this, EventArgs.Empty); }
+		}
 		private DefaultableBoolean showMinMaxButtons;
 
 		/// <summary>Whether the bars show buttons to their ends; a change draws them again.</summary>
@@ -28,8 +35,22 @@ namespace Infragistics.Win.UltraWinScrollBar
 			get { return this.showMinMaxButtons; }
 			set { this.showMinMaxButtons = value; if (this.Changed != null) this.Changed(this, EventArgs.Empty); }
 		}
-		public Appearance ButtonAppearanceHorizontal { get; set; } = new Appearance();
-		public Appearance ButtonAppearanceVertical { get; set; } = new Appearance();
+		private Appearance buttonAppearanceHorizontal;
+		private Appearance buttonAppearanceVertical;
+
+		/// <summary>The look of the horizontal bar's buttons; a change draws them again.</summary>
+		public Appearance ButtonAppearanceHorizontal
+		{
+			get { return this.buttonAppearanceHorizontal ?? (this.ButtonAppearanceHorizontal = new Appearance()); }
+			set { this.buttonAppearanceHorizontal = this.Watched(value); }
+		}
+
+		/// <summary>The look of the vertical bar's buttons; a change draws them again.</summary>
+		public Appearance ButtonAppearanceVertical
+		{
+			get { return this.buttonAppearanceVertical ?? (this.ButtonAppearanceVertical = new Appearance()); }
+			set { this.buttonAppearanceVertical = this.Watched(value); }
+		}
 		private int verticalScrollBarWidth;
 		private int horizontalScrollBarHeight;
 
@@ -79,12 +100,15 @@ namespace Infragistics.Win.UltraWinScrollBar
 					this.ThumbAppearance = new Appearance();
 				return this.thumbAppearance;
 			}
-			set
-			{
-				this.thumbAppearance = value;
-				if (value != null)
-					value.Changed += (sender, e) => { if (this.Changed != null) this.Changed(this, EventArgs.Empty); };
-			}
+			set { this.thumbAppearance = this.Watched(value); }
+		}
+
+		/// <summary>The appearance, whose changes raise Changed.</summary>
+		private Appearance Watched(Appearance value)
+		{
+			if (value != null)
+				value.Changed += (sender, e) => { if (this.Changed != null) this.Changed(this, EventArgs.Empty); };
+			return value;
 		}
 	}
 }

@@ -219,6 +219,8 @@ namespace Infragistics.Win.UltraWinSpellChecker
 				}
 				// The text is laid out only after the handle is made.
 				control.HandleCreated += delegate { control.BeginInvoke((MethodInvoker)delegate { this.Underline(control); }); };
+				// A control disposed (a grid's cell editing box once the edit ends) is checked no more.
+				control.Disposed += delegate { this.settings.Remove(control); };
 			}
 			this.settings[control] = settings;
 			this.Underline(control);

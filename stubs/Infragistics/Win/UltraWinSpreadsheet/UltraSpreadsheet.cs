@@ -54,30 +54,43 @@ namespace Infragistics.Win.UltraWinSpreadsheet
 			}
 		}
 
+		/// <summary>A column's width in pixels: the sheet's DefaultColumnWidth (in 256ths of a character, 7 pixels each, plus 5) where set.</summary>
+		private static int ColumnWidthOf(Worksheet sheet)
+		{
+			return sheet != null && sheet.DefaultColumnWidth > 0 ? (int)Math.Round(sheet.DefaultColumnWidth / 256 * 7 + 5) : ColumnWidth;
+		}
+
+		/// <summary>A row's height in pixels: its Height (in twips, 15 a pixel) where set.</summary>
+		private static int RowHeightOf(WorksheetRow row)
+		{
+			return row != null && row.Height >= 0 ? Math.Max(1, row.Height / 15) : RowHeight;
+		}
+
 		protected override void OnPaint(PaintEventArgs e)
 		{
 			base.OnPaint(e);
 			Graphics g = e.Graphics;
 			Worksheet sheet = this.Workbook.Worksheets.Count > 0 ? this.Workbook.Worksheets[0] : null;
-			int columns = (this.ClientSize.Width - RowHeaderWidth) / ColumnWidth + 1, rows = (this.ClientSize.Height - HeaderHeight) / RowHeight + 1;
+			int columnWidth = ColumnWidthOf(sheet);
+			int columns = (this.ClientSize.Width - RowHeaderWidth) / columnWidth + 1;
 			g.FillRectangle(SystemBrushes.Control, 0, 0, this.ClientSize.Width, HeaderHeight);
 			g.FillRectangle(SystemBrushes.Control, 0, 0, RowHeaderWidth, this.ClientSize.Height);
 			for (int c = 0; c < columns; c++)
 			{
-				Rectangle header = new Rectangle(RowHeaderWidth + c * ColumnWidth, 0, ColumnWidth, HeaderHeight);
+				Rectangle header = new Rectangle(RowHeaderWidth + c * columnWidth, 0, columnWidth, HeaderHeight);
 				g.DrawRectangle(SystemPens.ControlDark, header);
 				TextRenderer.DrawText(g, WorksheetRegion.ColumnName(c), this.Font, header, SystemColors.ControlText);
 			}
-			for (int r = 0; r < rows; r++)
+			for (int y = HeaderHeight, rowIndex = this.firstRow; y < this.ClientSize.Height; rowIndex++)
 			{
-				int y = HeaderHeight + r * RowHeight, rowIndex = this.firstRow + r;
-				Rectangle header = new Rectangle(0, y, RowHeaderWidth, RowHeight);
+				WorksheetRow row = sheet != null ? sheet.Rows.GetIfCreated(rowIndex) : null;
+				int rowHeight = RowHeightOf(row);
+				Rectangle header = new Rectangle(0, y, RowHeaderWidth, rowHeight);
 				g.DrawRectangle(SystemPens.ControlDark, header);
 				TextRenderer.DrawText(g, (rowIndex + 1).ToString(), this.Font, header, SystemColors.ControlText);
-				WorksheetRow row = sheet != null ? sheet.Rows.GetIfCreated(rowIndex) : null;
 				for (int c = 0; c < columns; c++)
 				{
-					Rectangle cell = new Rectangle(RowHeaderWidth + c * ColumnWidth, y, ColumnWidth, RowHeight);
+					Rectangle cell = new Rectangle(RowHeaderWidth + c * columnWidth, y, columnWidth, rowHeight);
 					g.DrawRectangle(SystemPens.ControlLight, cell);
 					WorksheetCell worksheetCell = row == null ? null : row.Cells.GetIfCreated(c);
 					if (worksheetCell == null)
@@ -87,6 +100,7 @@ namespace Infragistics.Win.UltraWinSpreadsheet
 					cell.Inflate(-2, 0);
 					TextRenderer.DrawText(g, worksheetCell.GetText(), this.Font, cell, this.ForeColor, align | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
 				}
+				y += rowHeight;
 			}
 		}
 

@@ -12,5 +12,20 @@ namespace Infragistics.Win.UltraWinToolbars
 			this.OnItemClicked(new ToolStripItemClickedEventArgs(item));
 			this.Close(ToolStripDropDownCloseReason.ItemClicked);
 		}
+
+		/// <summary>True while the menu closes to show again at once (see ShowAgain): no close-up or drop-down of its tool is reported.</summary>
+		internal bool ShowingAgain { get; private set; }
+
+		/// <summary>Closes the shown menu, fills it anew and shows it where it was: Mono's Show while shown would track app clicks twice,
+		/// and the leftover, which outlives the tool's item, fails on the next click or resize.</summary>
+		internal void ShowAgain(MethodInvoker fill)
+		{
+			System.Drawing.Point at = this.Location;
+			this.ShowingAgain = true;
+			this.Close();
+			fill();
+			this.Show(at);
+			this.ShowingAgain = false;
+		}
 	}
 }

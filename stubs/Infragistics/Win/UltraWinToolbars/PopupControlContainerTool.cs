@@ -28,9 +28,17 @@ namespace Infragistics.Win.UltraWinToolbars
 			if (control == null)
 				return;
 			this.ClosePopup();
+			// Closed, the control goes back (hidden) where it was, so that the tool finds it by name again.
+			Control home = control.Parent;
 			control.Visible = true;
 			this.dropDown = new ToolStripDropDown();
 			this.dropDown.Items.Add(new ToolStripControlHost(control));
+			this.dropDown.Closed += (sender, e) =>
+			{
+				control.Visible = false;
+				if (home != null && !home.IsDisposed)
+					home.Controls.Add(control);
+			};
 			this.dropDown.Show(location);
 		}
 

@@ -323,11 +323,14 @@ namespace Infragistics.Win.UltraWinToolbars
 					tools.Items.Add(new ToolStripSeparator());
 				tools.Items.Add(item);
 				// A menu or gallery of the dropped-down group that closes (a pick, a click elsewhere, Escape) closes the group too, once Mono is done
-				// with the close: Escape leaves the group's strip as the keyboard capture, which is let go before the group goes.
+				// with the close: Escape leaves the group's strip as the keyboard capture, which is let go before the group goes. One shown again
+				// by then (a gallery's filter pick) keeps the group.
 				ToolStripDropDownItem dropDownItem = item as ToolStripDropDownItem;
 				if (closeOnClick != null && dropDownItem != null)
 					dropDownItem.DropDown.Closed += (sender, e) => tools.BeginInvoke((MethodInvoker)(() =>
 					{
+						if (dropDownItem.DropDown.Visible)
+							return;
 						ReleaseCapture(tools);
 						closeOnClick.Close();
 					}));

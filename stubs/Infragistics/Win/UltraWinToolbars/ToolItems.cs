@@ -101,8 +101,8 @@ namespace Infragistics.Win.UltraWinToolbars
 					dropDown.DropDown = new GalleryDropDownMenu();
 				dropDown.DropDownItems.Add(new ToolStripSeparator());
 				dropDown.DropDownOpening += (sender, e) => FillDropDown(manager, tool, (ToolStripDropDownMenu)dropDown.DropDown);
-				dropDown.DropDownOpened += (sender, e) => manager.OnAfterToolDropdown(tool);
-				dropDown.DropDownClosed += (sender, e) => manager.OnAfterToolCloseup(tool);
+				dropDown.DropDownOpened += (sender, e) => { if (!ShowingAgain(dropDown.DropDown)) manager.OnAfterToolDropdown(tool); };
+				dropDown.DropDownClosed += (sender, e) => { if (!ShowingAgain(dropDown.DropDown)) manager.OnAfterToolCloseup(tool); };
 				// Mono doesn't dispose an item's drop-down with it: a gallery's (with its tiles) goes with the tool's item.
 				if (tool is PopupGalleryTool)
 					dropDown.Disposed += (sender, e) => dropDown.DropDown.Dispose();
@@ -155,8 +155,13 @@ namespace Infragistics.Win.UltraWinToolbars
 		private static void OnGalleryClosed(object sender, ToolStripDropDownClosedEventArgs e)
 		{
 			PopupGalleryTool gallery = ((ToolStripDropDown)sender).Tag as PopupGalleryTool;
-			if (gallery != null && gallery.ToolbarsManager != null)
+			if (gallery != null && gallery.ToolbarsManager != null && !ShowingAgain((ToolStripDropDown)sender))
 				gallery.ToolbarsManager.ActivateGalleryItem(gallery, null);
+		}
+
+		private static bool ShowingAgain(ToolStripDropDown dropDown)
+		{
+			return dropDown is GalleryDropDownMenu && ((GalleryDropDownMenu)dropDown).ShowingAgain;
 		}
 
 		/// <summary>A popup menu's tools, a list tool's items (a click selects one and raises ToolClick) or a gallery's items (a click selects it).</summary>
@@ -247,7 +252,7 @@ namespace Infragistics.Win.UltraWinToolbars
 					{
 						gallery.SelectedGroupFilterKey = key;
 						menu.Closing -= closing;
-						menu.BeginInvoke((MethodInvoker)(() => { FillGallery(manager, gallery, menu); menu.Show(menu.Location); }));
+						menu.BeginInvoke((MethodInvoker)(() => ((GalleryDropDownMenu)menu).ShowAgain(() => FillGallery(manager, gallery, menu))));
 					};
 					filters.DropDownItems.Add(choice);
 				}

@@ -1,0 +1,55 @@
+// Stand-in for the vendor control library (not its code): the summary dialog a header's summary button opens (the rest of the grid
+// is in UltraGrid.cs). It lists a check box per summary type that fits the column's data type (Sum and Average for numbers only),
+// checked where the band has that summary of the column; OK adds the checked ones, removes the unchecked ones and raises
+// AfterSummaryDialog.
+using System;
+using System.Collections.Generic;
+using System.Linq;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinGrid
+{
+	public partial class UltraGrid
+	{
+		private void ShowSummaryDialog(UltraGridColumn column)
+		{
+			Type type = System.Nullable.GetUnderlyingType(column.DataType ?? typeof(string)) ?? column.DataType ?? typeof(string);
+			bool numeric = type.IsPrimitive && type != typeof(bool) && type != typeof(char) || type == typeof(decimal);
+			List<SummaryType> types = numeric ? new List<SummaryType> { SummaryType.Average, SummaryType.Count, SummaryType.Maximum, SummaryType.Minimum, SummaryType.Sum }
+				: new List<SummaryType> { SummaryType.Count, SummaryType.Maximum, SummaryType.Minimum };
+			bool changed = false;
+			using (Form dialog = new Form { Text = "Select Summaries", FormBorderStyle = FormBorderStyle.FixedDialog, ShowInTaskbar = false, StartPosition = FormStartPosition.CenterParent, ClientSize = new System.Drawing.Size(220, 40 + 24 * types.Count) })
+			{
+				List<CheckBox> boxes = new List<CheckBox>();
+				foreach (SummaryType summaryType in types)
+				{
+					CheckBox box = new CheckBox { Text = summaryType.ToString(), Tag = summaryType, Left = 12, Top = 8 + 24 * boxes.Count, Width = 190 };
+					box.Checked = column.Band.Summaries.Any(s => s.SourceColumn == column && s.SummaryType == summaryType);
+					boxes.Add(box);
+					dialog.Controls.Add(box);
+				}
+				Button ok = new Button { Text = "OK", DialogResult = DialogResult.OK, Left = 50, Top = dialog.ClientSize.Height - 30, Width = 75 };
+				Button cancel = new Button { Text = "Cancel", DialogResult = DialogResult.Cancel, Left = 135, Top = ok.Top, Width = 75 };
+				dialog.Controls.AddRange(new Control[] { ok, cancel });
+				dialog.AcceptButton = ok;
+				dialog.CancelButton = cancel;
+				if (dialog.ShowDialog(this) != DialogResult.OK)
+					return;
+				foreach (CheckBox box in boxes)
+				{
+					List<SummarySettings> existing = column.Band.Summaries.Where(s => s.SourceColumn == column && s.SummaryType == (SummaryType)box.Tag).ToList();
+					if (box.Checked && existing.Count == 0)
+						column.Band.Summaries.Add((SummaryType)box.Tag, column, SummaryPosition.UseSummaryPositionColumn);
+					else if (!box.Checked && existing.Count > 0)
+						existing.ForEach(column.Band.Summaries.Remove);
+					else
+						continue;
+					changed = true;
+				}
+			}
+			if (this.AfterSummaryDialog != null)
+				this.AfterSummaryDialog(this, new AfterSummaryDialogEventArgs { Column = column, SummariesChanged = changed });
+			this.Invalidate();
+		}
+	}
+}
