@@ -14,14 +14,7 @@ namespace Infragistics.Win.UltraWinGrid
 		internal CheckState CellCheckState(UltraGridCell cell)
 		{
 			object value = cell.Value;
-			IEditorDataFilter filter = cell.Column.EditorResolved.DataFilter;
-			if (filter != null)
-			{
-				EditorDataFilterConvertArgs args = new EditorDataFilterConvertArgs { Direction = ConversionDirection.OwnerToEditor, Value = value };
-				object converted = filter.Convert(args);
-				if (args.Handled)
-					value = converted;
-			}
+			ConvertByDataFilter(cell.Column.EditorResolved.DataFilter, ConversionDirection.OwnerToEditor, ref value);
 			if (value is CheckState)
 				return (CheckState)value;
 			bool check;
@@ -36,15 +29,22 @@ namespace Infragistics.Win.UltraWinGrid
 			CheckState state = this.CellCheckState(cell);
 			bool triState = cell.Column.Style == ColumnStyle.TriStateCheckBox;
 			CheckState next = state == CheckState.Unchecked ? CheckState.Checked : state == CheckState.Checked && triState ? CheckState.Indeterminate : CheckState.Unchecked;
-			IEditorDataFilter filter = cell.Column.EditorResolved.DataFilter;
-			if (filter != null)
-			{
-				EditorDataFilterConvertArgs args = new EditorDataFilterConvertArgs { Direction = ConversionDirection.EditorToOwner, Value = next };
-				object converted = filter.Convert(args);
-				if (args.Handled)
-					return converted;
-			}
+			object value = next;
+			if (ConvertByDataFilter(cell.Column.EditorResolved.DataFilter, ConversionDirection.EditorToOwner, ref value))
+				return value;
 			return next == CheckState.Indeterminate ? (object)DBNull.Value : next == CheckState.Checked;
+		}
+
+		/// <summary>Converts the value by the editor's data filter (if any) in the direction; true where the filter handled it.</summary>
+		internal static bool ConvertByDataFilter(IEditorDataFilter filter, ConversionDirection direction, ref object value)
+		{
+			if (filter == null)
+				return false;
+			EditorDataFilterConvertArgs args = new EditorDataFilterConvertArgs { Direction = direction, Value = value };
+			object converted = filter.Convert(args);
+			if (args.Handled)
+				value = converted;
+			return args.Handled;
 		}
 
 		/// <summary>A flat check box in the state: an indeterminate box holds a grey square.</summary>

@@ -46,7 +46,7 @@ namespace Infragistics.Win.UltraWinGrid
 				if (selector.HasValue && selector.Value.Width > 0)
 				{
 					Color back = settings.RowSelectorAppearance.BackColor;
-					this.DrawHeaderFace(graphics, selector.Value, back.IsEmpty ? SystemColors.Control : back, !back.IsEmpty, band.Override.RowSelectorStyle != HeaderStyle.Default ? band.Override.RowSelectorStyle : this.displayLayout.Override.RowSelectorStyle, false);
+					this.DrawHeaderFace(graphics, selector.Value, back.IsEmpty ? SystemColors.Control : back, !back.IsEmpty, this.RowSelectorStyleOf(band), false);
 				}
 			}
 		}

@@ -57,9 +57,8 @@ namespace Infragistics.Win.UltraWinGrid
 			if (!(header.Column.EditorResolved is CheckEditor) || header.CheckBoxSynchronizationResolved == HeaderCheckBoxSynchronization.None)
 				return this.checkedHeaders.Contains(header) ? CheckState.Checked : CheckState.Unchecked;
 			List<UltraGridCell> cells = this.HeaderCheckCells(header, rows).ToList();
-			int checkedCount = cells.Count(c => this.CellCheckState(c) == CheckState.Checked);
-			int uncheckedCount = cells.Count(c => this.CellCheckState(c) == CheckState.Unchecked);
-			return cells.Count > 0 && checkedCount == cells.Count ? CheckState.Checked : uncheckedCount == cells.Count ? CheckState.Unchecked : CheckState.Indeterminate;
+			List<CheckState> states = cells.Select(this.CellCheckState).ToList();
+			return states.Count > 0 && states.All(s => s == CheckState.Checked) ? CheckState.Checked : states.All(s => s == CheckState.Unchecked) ? CheckState.Unchecked : CheckState.Indeterminate;
 		}
 
 		private void DrawHeaderCheckBox(Graphics graphics, ColumnHeader header, RowsCollection rows, Rectangle box)

@@ -122,9 +122,20 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			DefaultableBoolean show = band.Override.RowSelectors != DefaultableBoolean.Default ? band.Override.RowSelectors : this.displayLayout.Override.RowSelectors;
 			int width = band.Override.RowSelectorWidth > 0 ? band.Override.RowSelectorWidth : this.displayLayout.Override.RowSelectorWidth;
-			RowSelectorNumberStyle numbers = band.Override.RowSelectorNumberStyle != RowSelectorNumberStyle.None ? band.Override.RowSelectorNumberStyle : this.displayLayout.Override.RowSelectorNumberStyle;
-			int numbered = numbers == RowSelectorNumberStyle.RowIndex ? 13 + System.Windows.Forms.TextRenderer.MeasureText(Math.Max(this.Rows.Count, 99).ToString(), this.Font).Width : 0;
+			int numbered = this.RowSelectorNumberStyleOf(band) == RowSelectorNumberStyle.RowIndex ? 13 + System.Windows.Forms.TextRenderer.MeasureText(Math.Max(this.Rows.Count, 99).ToString(), this.Font).Width : 0;
 			return show == DefaultableBoolean.False ? 0 : width > 0 ? width : Math.Max(numbered, Infragistics.Win.Touch.UltraTouchProvider.Scale(this, BandIndent * (this.ShowsFixedRowButton(band) ? 2 : 1)));
+		}
+
+		/// <summary>The band's, else the layout's RowSelectorStyle.</summary>
+		private HeaderStyle RowSelectorStyleOf(UltraGridBand band)
+		{
+			return band.Override.RowSelectorStyle != HeaderStyle.Default ? band.Override.RowSelectorStyle : this.displayLayout.Override.RowSelectorStyle;
+		}
+
+		/// <summary>The band's, else the layout's RowSelectorNumberStyle.</summary>
+		private RowSelectorNumberStyle RowSelectorNumberStyleOf(UltraGridBand band)
+		{
+			return band.Override.RowSelectorNumberStyle != RowSelectorNumberStyle.None ? band.Override.RowSelectorNumberStyle : this.displayLayout.Override.RowSelectorNumberStyle;
 		}
 
 		/// <summary>A row's selector left of its cells, in its selector appearance's back colour (a fixed row's in the fixed row selector appearance's), marked where the row is active, with the fixed row button where the band shows it.</summary>
@@ -140,12 +151,11 @@ namespace Infragistics.Win.UltraWinGrid
 			Color fixedBack = this.IsFixed(row) ? this.displayLayout.Override.FixedRowSelectorAppearance.BackColor : Color.Empty;
 			Color back = !errorBack.IsEmpty ? errorBack : !row.RowSelectorAppearance.BackColor.IsEmpty ? row.RowSelectorAppearance.BackColor : !this.HotRowSelectorColor(row).IsEmpty ? this.HotRowSelectorColor(row) : fixedBack;
 			// A RowSelectorStyle (the band's, else the layout's) gives the selectors its look.
-			this.DrawHeaderFace(graphics, box, back.IsEmpty ? SystemColors.Control : back, !back.IsEmpty, row.Band.Override.RowSelectorStyle != HeaderStyle.Default ? row.Band.Override.RowSelectorStyle : this.displayLayout.Override.RowSelectorStyle, false);
+			this.DrawHeaderFace(graphics, box, back.IsEmpty ? SystemColors.Control : back, !back.IsEmpty, this.RowSelectorStyleOf(row.Band), false);
 			if (inError)
 				DrawDataErrorMark(graphics, box);
 			// RowIndex numbers the data rows from 1, right of the active row's mark.
-			RowSelectorNumberStyle numbers = row.Band.Override.RowSelectorNumberStyle != RowSelectorNumberStyle.None ? row.Band.Override.RowSelectorNumberStyle : this.displayLayout.Override.RowSelectorNumberStyle;
-			if (numbers == RowSelectorNumberStyle.RowIndex && row.ListObject != null && !row.IsGroupByRow && row.Index >= 0)
+			if (this.RowSelectorNumberStyleOf(row.Band) == RowSelectorNumberStyle.RowIndex && row.ListObject != null && !row.IsGroupByRow && row.Index >= 0)
 				System.Windows.Forms.TextRenderer.DrawText(graphics, (row.Index + 1).ToString(), this.Font, Rectangle.Inflate(box, -2, 0), SystemColors.ControlText, System.Windows.Forms.TextFormatFlags.Right | System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.SingleLine);
 			if (row == this.ActiveRow)
 			{

@@ -102,7 +102,7 @@ namespace Infragistics.Win.UltraWinGrid
 			UltraGridRow selectorRow = cell == null && e.Button == MouseButtons.Left ? this.RowSelectorAt(e.Location) : null;
 			if (selectorRow != null && this.DoubleClickRow != null)
 				this.DoubleClickRow(this, new DoubleClickRowEventArgs { Row = selectorRow, RowArea = RowArea.RowSelectorArea });
-			HeaderBase header = cell == null && selectorRow == null && e.Button == MouseButtons.Left ? this.GetHeaderBounds().Where(b => b.Value.Contains(e.Location)).Select(b => b.Key).FirstOrDefault() : null;
+			HeaderBase header = cell == null && selectorRow == null && e.Button == MouseButtons.Left ? this.HeaderAt(e.Location) : null;
 			if (header != null && this.DoubleClickHeader != null)
 				this.DoubleClickHeader(this, new DoubleClickHeaderEventArgs { Header = header });
 			if (cell != null && cell.Row.Band.RowEditTemplate != null && (this.RowEditTemplateUITypeOf(cell.Row.Band) & RowEditTemplateUIType.OnDoubleClickRow) != 0)
@@ -1067,7 +1067,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>How many of the top lines stay in view.</summary>
 		private int fixedLineCount;
 
-		/// <summary>The lines GetLines gives while a mouse move is handled (null: it lays them out).</summary>
+		/// <summary>The lines GetLines gives while a hover or a mouse press is handled (null: it lays them out).</summary>
 		private List<object> heldLines;
 
 		/// <summary>Whether a top line stays in view: the group-by and add-new boxes, the top band's headers and filter row, an add row fixed on top, its rows fixed on top.</summary>
@@ -1534,7 +1534,7 @@ namespace Infragistics.Win.UltraWinGrid
 				// The active row (where active appearances are on) and the selected rows are highlighted in the active row appearance's
 				// colours, else the system's; the filter row and the add row have a tinted background, rows a filter leaves out grey text.
 				// Where a click selects cells, the active row isn't highlighted (its selected cells are).
-				CellClickAction bandClick = band.Override.CellClickAction != CellClickAction.Default ? band.Override.CellClickAction : this.displayLayout.Override.CellClickAction;
+				CellClickAction bandClick = this.GetCellClickAction(band);
 				bool rowActive = row != null && row.ListObject != null && ((row == this.ActiveRow && this.displayLayout.Override.ActiveAppearancesEnabled != DefaultableBoolean.False && bandClick != CellClickAction.CellSelect) || this.selected.Rows.Contains(row));
 				Appearance activeAppearance = this.displayLayout.Override.ActiveRowAppearance;
 				Color highlightBack = activeAppearance != null && !activeAppearance.BackColor.IsEmpty ? activeAppearance.BackColor : SystemColors.Highlight;
@@ -1560,6 +1560,9 @@ namespace Infragistics.Win.UltraWinGrid
 					DrawExpansionIndicator(e.Graphics, this.ExpansionIndicatorRect(row, y), row.Expanded);
 				// Headers of several lines are that much higher, their captions wrapped; a row is its RowHeight high, its multiline cells' text wrapped where it is higher than a line.
 				int headerLines = HeaderLineCount(lines, i);
+				// The last fixed column ends in the fixed cell separator.
+				UltraGridColumn lastFixed = this.displayLayout.Override.FixedCellSeparatorColor.IsEmpty ? null
+					: band.Columns.Cast<UltraGridColumn>().Where(c => !c.Hidden && this.IsFixedColumn(c)).OrderBy(c => c.Header.VisiblePosition).LastOrDefault();
 				// A column scrolled out of sight has no width and draws nothing.
 				foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(band, y).Where(b => b.Value.Width > 0))
 				{
@@ -1660,8 +1663,7 @@ namespace Infragistics.Win.UltraWinGrid
 							e.Graphics.FillRectangle(back, cellBounds);
 					if (spacing > 0)
 						e.Graphics.DrawRectangle(SystemPens.ControlDark, cellBounds.X, cellBounds.Y, cellBounds.Width - 1, cellBounds.Height - 1);
-					// The last fixed column ends in the fixed cell separator.
-					if (!this.displayLayout.Override.FixedCellSeparatorColor.IsEmpty && band.Columns.Cast<UltraGridColumn>().Where(c => !c.Hidden && this.IsFixedColumn(c)).OrderBy(c => c.Header.VisiblePosition).LastOrDefault() == bounds.Key)
+					if (lastFixed == bounds.Key)
 						using (Pen separator = new Pen(this.displayLayout.Override.FixedCellSeparatorColor, 2))
 							e.Graphics.DrawLine(separator, cellBounds.Right - 1, cellBounds.Y, cellBounds.Right - 1, cellBounds.Bottom);
 					if (cell == this.activeCell)
@@ -2161,9 +2163,13 @@ namespace Infragistics.Win.UltraWinGrid
 
 		private CellClickAction GetCellClickAction(UltraGridColumn column)
 		{
-			if (column.CellClickAction != CellClickAction.Default)
-				return column.CellClickAction;
-			CellClickAction action = this.BandOverride(column.Band).CellClickAction;
+			return column.CellClickAction != CellClickAction.Default ? column.CellClickAction : this.GetCellClickAction(column.Band);
+		}
+
+		/// <summary>The band's, else the layout's cell click action.</summary>
+		private CellClickAction GetCellClickAction(UltraGridBand band)
+		{
+			CellClickAction action = this.BandOverride(band).CellClickAction;
 			return action != CellClickAction.Default ? action : this.displayLayout.Override.CellClickAction;
 		}
 

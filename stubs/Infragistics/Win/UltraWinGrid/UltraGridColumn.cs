@@ -324,15 +324,8 @@ namespace Infragistics.Win.UltraWinGrid
 			UltraGrid grid = this.Band == null || this.Band.Layout == null ? null : this.Band.Layout.Grid;
 			if (grid == null)
 				return;
-			object value = check;
-			IEditorDataFilter filter = this.Editor == null ? null : this.Editor.DataFilter;
-			if (filter != null)
-			{
-				EditorDataFilterConvertArgs args = new EditorDataFilterConvertArgs { Direction = ConversionDirection.EditorToOwner, Value = check ? System.Windows.Forms.CheckState.Checked : System.Windows.Forms.CheckState.Unchecked };
-				object converted = filter.Convert(args);
-				if (args.Handled)
-					value = converted;
-			}
+			object state = check ? System.Windows.Forms.CheckState.Checked : System.Windows.Forms.CheckState.Unchecked;
+			object value = UltraGrid.ConvertByDataFilter(this.Editor == null ? null : this.Editor.DataFilter, ConversionDirection.EditorToOwner, ref state) ? state : check;
 			System.Collections.Generic.List<UltraGridRow> targets = new System.Collections.Generic.List<UltraGridRow>();
 			if (rows != null && !rows.IsGroupByRows)
 				targets.AddRange(rows);
