@@ -37,6 +37,8 @@ namespace Infragistics.Samples
 			UltraSpreadsheet Spreadsheet = this.CreateSpreadsheet();
 
 			this.PanelCenter.ClientArea.Controls.Add(Spreadsheet);
+			// Docked controls take their place back to front: in front, the spreadsheet fills what the right panel leaves.
+			Spreadsheet.BringToFront();
 
 			// Set the initial value on cboSortColumn before registering the event handler
 			this.cboSortColumn.SelectedIndex = 0;

@@ -27,6 +27,10 @@ Public Class Form1
 
         'Get Database Connection (String)
         If c_dataConnection IsNot Nothing Then c_dataConnection.ConnectionString = (New DatabaseConnection()).ConnectionString
+
+        ' The form's auto-scaling (AutoScaleBaseSize, before Load) sizes the form, whose Resize fits the grid to it, and then
+        ' scales the grid too: the grid fits the scaled form again.
+        Form1_Resize(Me, EventArgs.Empty)
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -54,9 +54,10 @@ namespace Infragistics.Win.UltraWinSchedule.Samples
 
         /// <summary>
         /// Getter only, but it returns the settings' own appearance object, so edits to its members
-        /// act on that appearance directly.
+        /// act on that appearance directly. Its category is not named like it: Mono's property grid
+        /// shows nothing for a property whose category has its own name.
         /// </summary>
-        [Category("Appearance")]
+        [Category("Time Range")]
         [LocalDescription("TimeRange_Appearance")]
         public AppearanceBase Appearance
         {

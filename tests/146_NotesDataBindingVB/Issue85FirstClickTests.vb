@@ -6,7 +6,7 @@ Imports Xunit
 
 Public Class Issue85FirstClickTests
 
-    ' Scrolled down with no active row, a press on Buchanan focuses the grid and edits Buchanan (not the first row, scrolled back to the top).
+    ' Scrolled down with the first row active (the binding's position), a press on Buchanan focuses the grid and edits Buchanan (not the first row, scrolled back to the top).
     <Fact>
     Public Sub FirstPressAfterScrolling_EditsTheRowPressed()
         Dim form As New frmMain()
@@ -21,7 +21,7 @@ Public Class Issue85FirstClickTests
             Dim bar As VScrollBar = grid.Controls.OfType(Of VScrollBar)().Single()
             bar.Value = bar.Maximum - bar.LargeChange + 1
             Application.DoEvents()
-            Assert.Null(grid.ActiveRow)
+            Assert.Same(grid.Rows(0), grid.ActiveRow)
             Dim buchanan As UltraGridRow = grid.Rows.Cast(Of UltraGridRow)().Single(Function(r) CStr(r.Cells("LastName").Value) = "Buchanan")
             Dim cell As Drawing.Rectangle = buchanan.Cells("LastName").GetUIElement(Nothing, Nothing).Rect
             ' The press as the window system sends it: WM_LBUTTONDOWN with the point.

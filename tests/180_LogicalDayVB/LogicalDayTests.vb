@@ -117,9 +117,11 @@ Public Class LogicalDayTests
     End Sub
 
     <Fact>
-    Public Sub DoubleClickingASlotBeforeTheLogicalDay_SavesTheNewAppointmentMovedIntoIt()
+    Public Sub DoubleClickingASlotPastTheLogicalDay_SavesTheNewAppointmentMovedIntoIt()
         Run(Sub(form)
                 GetType(frmMain).GetField("displayMessage", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(form, False)
+                ' The view's slots run over the logical day: with 8:15 hours its last slot (17:00 to 17:30) ends past it.
+                form.cboLogicalDayDuration_Minutes.Text = "15"
                 Dim view = form.ultraDayView1
                 ' The dialog opens modally: a timer types the subject and clicks Save and Close.
                 Dim saver As New System.Windows.Forms.Timer With {.Interval = 50}
@@ -133,16 +135,16 @@ Public Class LogicalDayTests
                                        End Sub
                 saver.Start()
                 Try
-                    ' A double click on the first slot row (before the logical day).
-                    Dim e As New MouseEventArgs(MouseButtons.Left, 2, 60, 25, 0)
+                    ' A double click on the last slot row (the 17th, each 18 pixels high).
+                    Dim e As New MouseEventArgs(MouseButtons.Left, 2, 60, 25 + 16 * 18, 0)
                     GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(view, New Object() {e})
                     GetType(Control).GetMethod("OnMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(view, New Object() {e})
                 Finally
                     saver.Dispose()
                 End Try
                 Dim saved = form.ultraCalendarInfo1.Appointments.Cast(Of Appointment)().Single(Function(a) a.Subject = "Early call")
-                Assert.Equal(DateTime.Today.AddHours(9), saved.StartDateTime)
-                Assert.Equal(DateTime.Today.AddHours(17), saved.EndDateTime)
+                Assert.Equal(DateTime.Today.AddHours(17), saved.StartDateTime)
+                Assert.Equal(DateTime.Today.AddHours(17.25), saved.EndDateTime)
             End Sub)
     End Sub
 

@@ -40,5 +40,19 @@ namespace GroupByBreakTests
             Assert.Equal("CountryName : United States (1 item)", grid.Rows[0].Description);
             Assert.Equal("CountryName : United Kingdom (1 item)", grid.Rows[1].Description);
         }
+
+        // Issue 93: grouped by FirstCharacter and sorted descending, the rows inside a group follow the descending order of their full names.
+        [Fact]
+        public void DescendingFirstCharacterGroups_ListTheirRowsDescending()
+        {
+            UltraGrid grid = (UltraGrid)this.form.Controls.Find("ultraGrid1", true).Single();
+            UltraGridColumn country = grid.DisplayLayout.Bands[0].SortedColumns[0];
+            Assert.Equal(GroupByMode.FirstCharacter, country.GroupByMode);
+            country.SortIndicator = SortIndicator.Descending;
+            Assert.Equal("CountryName : U (2 items)", grid.Rows[0].Description);
+            UltraGridRow first = grid.Rows[0].GetChild(ChildRow.First);
+            Assert.Equal("United States", first.Cells["CountryName"].Text);
+            Assert.Equal("United Kingdom", first.GetSibling(SiblingRow.Next).Cells["CountryName"].Text);
+        }
     }
 }

@@ -25,7 +25,7 @@ namespace LimitToList_CS.Tests
         }
 
         [Fact]
-        public void TextNotInTheList_RaisesItemNotInListBeforeValidating_OnlyWhileTheListLimitsTheValue()
+        public void TextNotInTheList_RaisesItemNotInListInsteadOfValidating_OnlyWhileTheListLimitsTheValue()
         {
             Form1 form = new Form1();
             try
@@ -34,7 +34,7 @@ namespace LimitToList_CS.Tests
                 Application.DoEvents();
                 Assert.Equal("n", Find<UltraComboEditor>(form, "ultraComboEditor1").Value);
 
-                Assert.Equal(new[] { "Leave", "ItemNotInList\tInvalidText = Up  LastValidValue = n", "Validating", "Validated" }, TypeAndLeave(form, "Up"));
+                Assert.Equal(new[] { "Leave", "ItemNotInList\tInvalidText = Up  LastValidValue = n" }, TypeAndLeave(form, "Up"));
                 Assert.Equal(new[] { "Leave", "Validating", "Validated" }, TypeAndLeave(form, "East"));
 
                 Find<CheckBox>(form, "chkUseLimitToList").Checked = false;
@@ -47,7 +47,7 @@ namespace LimitToList_CS.Tests
         }
 
         [Fact]
-        public void TextNotInTheList_GoesBackToTheLastItemAsTheFocusLeaves()
+        public void TextNotInTheList_KeepsTheFocusOnTheText()
         {
             Form1 form = new Form1();
             try
@@ -56,8 +56,8 @@ namespace LimitToList_CS.Tests
                 Application.DoEvents();
                 UltraComboEditor combo = Find<UltraComboEditor>(form, "ultraComboEditor1");
                 TypeAndLeave(form, "xyz");
-                Assert.Equal("North", combo.Text);
-                Assert.Equal("n", combo.Value);
+                Assert.True(combo.ContainsFocus);
+                Assert.Equal("xyz", combo.Text);
             }
             finally
             {

@@ -89,7 +89,7 @@ public class RowFilteringTests : IDisposable
         // The first Products header is the one over Beverages' products.
         System.Drawing.Rectangle header = Grid.DisplayLayout.Bands[1].Columns["ProductName"].Header.GetUIElement().Rect;
         PressAt(new System.Drawing.Point(header.Right - 8, header.Y + header.Height / 2));
-        Assert.Equal(new[] { "(All)", "(Blanks)", "(NonBlanks)", "Chai", "Chang" }, PickFromFilterDropDown("Chang"));
+        Assert.Equal(new[] { "(All)", "(Custom)", "(Blanks)", "(NonBlanks)", "Chai", "Chang" }, PickFromFilterDropDown("Chang"));
         Assert.Equal(new[] { "Chang" }, Products(0));
         Assert.Equal(3, Products(1).Length);
         // Over the whole band, the band's own (empty) filters apply again.

@@ -347,7 +347,7 @@ Public Class FormsBTests
             Assert.Equal(Infragistics.Win.UltraWinGrid.ShowExpansionIndicator.CheckOnDisplay, o.ExpansionIndicator)
             Assert.Equal("Preview", g.DisplayLayout.Bands(0).AutoPreviewField)
             Assert.True(g.Rows.Count > 0)
-            Assert.Equal("Row Properties Auto Preview Description", g.Rows(0).Cells("Preview").Value)
+            Assert.Equal(Global.My.Resources.Resources.frmRowProperties_AutoPreview_Description, g.Rows(0).Cells("Preview").Value)
             Dim sizing As ComboBox = CType(Ctl(f, "cboRowSizing"), ComboBox)
             sizing.SelectedIndex = sizing.Items.IndexOf(RowSizing.Free.ToString())
             Assert.Equal(RowSizing.Free, o.RowSizing)

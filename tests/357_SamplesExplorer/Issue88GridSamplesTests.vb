@@ -145,7 +145,7 @@ Public Class Issue88GridSamplesTests
         End Try
     End Sub
 
-    ' frmColumnChooser: a header dragged onto the chooser hides its column, which the chooser (hidden columns only) then lists;
+    ' frmColumnChooser: a header dragged onto the chooser hides its column, which the chooser then lists unticked;
     ' ticking it there shows the column again.
     <Fact>
     Public Sub ColumnChooser_DraggedHeaderIsHiddenAndListed()
@@ -165,8 +165,10 @@ Public Class Issue88GridSamplesTests
             Invoke(grid, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, target.X, target.Y, 0))
             Application.DoEvents()
             Assert.True(contact.Hidden)
-            Assert.Equal({"ContactName"}, list.Items.Cast(Of String)().ToArray())
-            list.SetItemChecked(0, True)
+            ' The chooser lists all columns (its default style), the hidden one unchecked.
+            Dim index As Integer = list.Items.IndexOf("ContactName")
+            Assert.False(list.GetItemChecked(index))
+            list.SetItemChecked(index, True)
             Assert.False(contact.Hidden)
         Finally
             explorer.Dispose()

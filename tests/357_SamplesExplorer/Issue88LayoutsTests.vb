@@ -84,6 +84,8 @@ Public Class Issue88LayoutsTests
             Dim pin As Rectangle = CType(GetType(UltraGrid).GetMethod("PinButtonRect", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {column, header}), Rectangle?).Value
             GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, pin.X + 2, pin.Y + 2, 0)})
             Assert.True(column.Header.Fixed)
+            ' The first row, active since the grid was bound, would show in the active row's colours.
+            grid.ActiveRow = Nothing
             Using bmp As New Bitmap(grid.Width, grid.Height)
                 grid.DrawToBitmap(bmp, New Rectangle(0, 0, grid.Width, grid.Height))
                 Assert.Equal(Color.LightYellow.ToArgb(), bmp.GetPixel(header.Right - 8, header.Bottom + 4).ToArgb())

@@ -189,6 +189,8 @@ namespace UltraWinSchedule_Outlook_CS.Tests
             WithForm(form =>
             {
                 UltraCalendarInfo info = Info(form);
+                // The dialog offers Recurrence only where the calendar allows recurring appointments.
+                info.AllowRecurringAppointments = true;
                 ClickTool(form, "AddAppointment");
                 Appointment appointment = info.Appointments.Cast<Appointment>().Single();
                 WhenShown<RecurrenceDialog2007>(dialog =>

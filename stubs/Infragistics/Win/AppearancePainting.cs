@@ -44,6 +44,15 @@ namespace Infragistics.Win
 			return alpha == Alpha.UseAlphaLevel && level > 0 && level < 255 ? Color.FromArgb(level * color.A / 255, color) : color;
 		}
 
+		/// <summary>The colour that the appearance's back colour (at its alpha) makes laid over the colour under it (that colour where it sets none).</summary>
+		internal static Color Tint(Color under, Appearance a)
+		{
+			if (a == null || a.BackColor.IsEmpty || a.BackColorAlpha == Alpha.Transparent)
+				return under;
+			Color over = WithAlpha(a.BackColor, a.BackColorAlpha, a.AlphaLevel);
+			return Color.FromArgb((over.R * over.A + under.R * (255 - over.A)) / 255, (over.G * over.A + under.G * (255 - over.A)) / 255, (over.B * over.A + under.B * (255 - over.A)) / 255);
+		}
+
 		/// <summary>Fills with the colour, or blends the colours the gradient style's way: linear (vertical, horizontal, diagonal, the glass styles by
 		/// their side), a bump (the second colour in the middle), or from the middle out (circular, elliptical, rectangular).</summary>
 		private static void FillGradient(Graphics g, Rectangle r, Color back, Color back2, GradientStyle style)

@@ -8,5 +8,12 @@ namespace Infragistics.Win
 			: base(parent)
 		{
 		}
+
+		/// <summary>In its appearance's font (bold ...) where that sets one.</summary>
+		internal override void Draw(System.Drawing.Graphics graphics, System.Drawing.Font font)
+		{
+			using (System.Drawing.Font own = this.Appearance == null ? null : AppearancePainting.CreateFont(font, this.Appearance.FontData))
+				base.Draw(graphics, own ?? font);
+		}
 	}
 }

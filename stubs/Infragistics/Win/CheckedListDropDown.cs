@@ -10,7 +10,7 @@ namespace Infragistics.Win
 	{
 		/// <summary>Adds to the menu a check box item for each text, in the state checkState gives; a click on one calls toggle with its index
 		/// and shows the states after it (a handler of the change may have checked or unchecked others), and the menu opens again at the point
-		/// on the owner for the next check (closing it otherwise closes it).</summary>
+		/// on the owner for the next check (closing it otherwise, or Enter, closes it).</summary>
 		internal static void AddCheckItems(ContextMenuStrip menu, Control owner, Point at, IList<string> texts, Func<int, CheckState> checkState, Action<int> toggle)
 		{
 			menu.Font = owner.Font;
@@ -34,6 +34,12 @@ namespace Infragistics.Win
 				};
 				menu.Items.Add(item);
 			}
+			// Enter closes the list as it is (the menu would take it as a click on the highlighted item, checking or unchecking it).
+			menu.PreviewKeyDown += (sender, args) =>
+			{
+				if (args.KeyCode == Keys.Enter)
+					menu.Close(ToolStripDropDownCloseReason.Keyboard);
+			};
 			menu.Closed += (sender, args) =>
 			{
 				if (args.CloseReason == ToolStripDropDownCloseReason.ItemClicked && !owner.IsDisposed)

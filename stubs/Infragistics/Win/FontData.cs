@@ -1,6 +1,8 @@
 // Stand-in for the vendor control library (not its code): the font settings of an appearance.
 namespace Infragistics.Win
 {
+	/// <summary>Expandable in a property grid, so that a look's font can be set there.</summary>
+	[System.ComponentModel.TypeConverter(typeof(System.ComponentModel.ExpandableObjectConverter))]
 	public class FontData
 	{
 		private string name;
@@ -26,10 +28,22 @@ namespace Infragistics.Win
 		public string ItalicAsString { get; set; }
 		public string StrikeoutAsString { get; set; }
 		public string UnderlineAsString { get; set; }
-		public DefaultableBoolean Bold { get; set; }
-		public DefaultableBoolean Italic { get; set; }
-		public DefaultableBoolean Underline { get; set; }
-		public DefaultableBoolean Strikeout { get; set; }
+		private DefaultableBoolean bold, italic, underline, strikeout;
+
+		/// <summary>The font's styles; a change draws the owning appearance's control again.</summary>
+		public DefaultableBoolean Bold { get { return this.bold; } set { this.SetStyle(ref this.bold, value); } }
+		public DefaultableBoolean Italic { get { return this.italic; } set { this.SetStyle(ref this.italic, value); } }
+		public DefaultableBoolean Underline { get { return this.underline; } set { this.SetStyle(ref this.underline, value); } }
+		public DefaultableBoolean Strikeout { get { return this.strikeout; } set { this.SetStyle(ref this.strikeout, value); } }
+
+		private void SetStyle(ref DefaultableBoolean style, DefaultableBoolean value)
+		{
+			if (style == value)
+				return;
+			style = value;
+			if (this.Owner != null)
+				this.Owner.OnChanged();
+		}
 
 		/// <summary>A copy of these settings (used when an appearance is cloned).</summary>
 		internal FontData Copy()

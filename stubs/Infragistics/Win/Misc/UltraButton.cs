@@ -50,7 +50,7 @@ namespace Infragistics.Win.Misc
 
         /// <summary>
         /// Over the face: the appearance's background image (the disabled one while disabled, the hot-track one under the mouse
-        /// where hot tracking is on), stretched, and its image (centred, or at the left beside a text).
+        /// where hot tracking is on), stretched, and its image (centred, or at the left beside a text; at the right, right to left).
         /// </summary>
         protected override void OnPaint(PaintEventArgs e)
         {
@@ -64,7 +64,7 @@ namespace Infragistics.Win.Misc
                 e.Graphics.DrawImage(background, this.ClientRectangle);
             System.Drawing.Image image = this.Appearance.Image as System.Drawing.Image;
             if (image != null)
-                e.Graphics.DrawImage(image, string.IsNullOrEmpty(this.Text) ? (this.Width - image.Width) / 2 : 4, (this.Height - image.Height) / 2, image.Width, image.Height);
+                e.Graphics.DrawImage(image, string.IsNullOrEmpty(this.Text) ? (this.Width - image.Width) / 2 : this.RightToLeft == RightToLeft.Yes ? this.Width - image.Width - 4 : 4, (this.Height - image.Height) / 2, image.Width, image.Height);
         }
 
         protected override void OnMouseEnter(System.EventArgs e)

@@ -10,7 +10,21 @@ namespace Infragistics.Win.Misc
 		public new GroupBoxBorderStyle BorderStyle { get; set; }
 		public Appearance HeaderAppearance { get; set; }
 		public Appearance ContentAreaAppearance { get; set; } = new Appearance();
-		public Appearance Appearance { get; set; } = new Appearance();
+		private Appearance appearance = new Appearance();
+
+		/// <summary>The box's colour: its appearance's back colour laid over its own (and what its children inherit).</summary>
+		public override System.Drawing.Color BackColor
+		{
+			get { return AppearancePainting.Tint(base.BackColor, this.appearance); }
+			set { base.BackColor = value; }
+		}
+
+		/// <summary>The box's look: its back colour tints the box (its alpha letting the colour under it show).</summary>
+		public Appearance Appearance
+		{
+			get { return this.appearance; }
+			set { this.appearance = value; this.Invalidate(true); }
+		}
 		public GroupBoxViewStyle ViewStyle { get; set; }
 		public GroupBoxCaptionAlignment CaptionAlignment { get; set; }
 		public GroupBoxContentPadding ContentPadding { get; } = new GroupBoxContentPadding();

@@ -185,7 +185,8 @@ namespace Infragistics.Win.Misc
                 Color fore = this.Look(a => a.ForeColor, c => !c.IsEmpty);
                 bool bold = this.LookIsBold;
                 Font font = AppearancePainting.CreateFont(this.Font, this.Appearance.FontData);
-                if (image == null && fore.IsEmpty && !bold && font == null)
+                bool rightToLeft = this.RightToLeft == RightToLeft.Yes;
+                if (image == null && fore.IsEmpty && !bold && font == null && !rightToLeft)
                 {
                     base.OnPaint(e);
                     return;
@@ -193,10 +194,13 @@ namespace Infragistics.Win.Misc
                 Rectangle r = this.ClientRectangle;
                 if (image != null)
                 {
-                    e.Graphics.DrawImage(image, r.X + 2, r.Y + (r.Height - image.Height) / 2, image.Width, image.Height);
-                    r = Rectangle.FromLTRB(r.X + image.Width + 4, r.Y, r.Right, r.Bottom);
+                    e.Graphics.DrawImage(image, rightToLeft ? r.Right - image.Width - 2 : r.X + 2, r.Y + (r.Height - image.Height) / 2, image.Width, image.Height);
+                    r = rightToLeft ? Rectangle.FromLTRB(r.X, r.Y, r.Right - image.Width - 4, r.Bottom) : Rectangle.FromLTRB(r.X + image.Width + 4, r.Y, r.Right, r.Bottom);
                 }
+                // Right to left, the image stands at the right and the text's alignment is mirrored.
                 string align = this.TextAlign.ToString();
+                if (rightToLeft)
+                    align = align.EndsWith("Left") ? align.Replace("Left", "Right") : align.Replace("Right", "Left");
                 TextFormatFlags flags = TextFormatFlags.WordBreak | (align.EndsWith("Center") ? TextFormatFlags.HorizontalCenter : align.EndsWith("Right") ? TextFormatFlags.Right : TextFormatFlags.Left)
                     | (align.StartsWith("Middle") ? TextFormatFlags.VerticalCenter : align.StartsWith("Bottom") ? TextFormatFlags.Bottom : TextFormatFlags.Top);
                 using (font)

@@ -53,6 +53,14 @@ namespace Infragistics.Win.Misc
                 bar.Invalidate();
         }
 
+        /// <summary>A scroll draws the area, its children and its bars anew, so no strip of their old places stays.</summary>
+        protected override void OnScroll(ScrollEventArgs se)
+        {
+            base.OnScroll(se);
+            this.Invalidate(true);
+            this.InvalidateScrollBars();
+        }
+
         /// <summary>The back colour the designer writes for the area; it is the area's BackColor.</summary>
         public Color BackColorInternal
         {

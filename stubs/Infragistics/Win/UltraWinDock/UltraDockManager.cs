@@ -391,6 +391,7 @@ namespace Infragistics.Win.UltraWinDock
 			this.layingOut = true;
 			try
 			{
+				this.AddUnpinnedControls();
 				AutoHideControl autoHide = this.AutoHideControl;
 				foreach (DockableControlPane pane in this.ControlPanes)
 				{
@@ -429,6 +430,26 @@ namespace Infragistics.Win.UltraWinDock
 			{
 				this.layingOut = false;
 			}
+		}
+
+		/// <summary>
+		/// A host that lacks an unpinned tab area on the side of an unpinned pane, or the auto-hide control, gets one, as it gets a
+		/// missing docking area: a tab area just outside the docking areas.
+		/// </summary>
+		private void AddUnpinnedControls()
+		{
+			List<DockStyle> sides = this.ControlPanes.Where(p => !p.Pinned && !p.Closed && !p.IsFloating).Select(p => SideOf(p.DockAreaPane.DockedLocation, null)).Where(s => s != DockStyle.Fill).Distinct().ToList();
+			if (sides.Count == 0)
+				return;
+			foreach (DockStyle side in sides.Where(s => !this.HostControls<UnpinnedTabArea>().Any(t => t.Owner == this && t.Dock == s)))
+			{
+				int index = this.HostControls<WindowDockingArea>().Where(a => a.Owner == this).Select(a => this.HostControl.Controls.IndexOf(a)).DefaultIfEmpty(-1).Max() + 1;
+				UnpinnedTabArea tabArea = new UnpinnedTabArea { Owner = this, Dock = side };
+				this.HostControl.Controls.Add(tabArea);
+				this.HostControl.Controls.SetChildIndex(tabArea, index);
+			}
+			if (this.AutoHideControl == null)
+				this.HostControl.Controls.Add(new AutoHideControl { Owner = this, Visible = false });
 		}
 
 		private void LayoutPane(WindowDockingArea control, DockablePaneBase pane, Rectangle rect)

@@ -90,7 +90,8 @@ namespace Infragistics.Win.UltraWinEditors
                 this.CheckedValueChanged(this, e);
         }
 
-        /// <summary>Under touch metrics the check box is drawn again over Mono's, half as large again, its text after it; so is an image glyph, at its size.</summary>
+        /// <summary>Under touch metrics the check box is drawn again over Mono's, half as large again, its text after it; so is an image glyph, at its size,
+        /// and right to left the box at the right with the text before it.</summary>
         protected override void OnPaint(PaintEventArgs e)
         {
             base.OnPaint(e);
@@ -98,7 +99,8 @@ namespace Infragistics.Win.UltraWinEditors
             CheckBoxImageGlyphInfo images = this.GlyphInfo as CheckBoxImageGlyphInfo;
             // The library's glyph styles by name: Standard is drawn raised, the Office ones blue.
             string style = this.GlyphInfo == null || images != null ? string.Empty : this.GlyphInfo.ToString();
-            if ((size == 13 && images == null && !style.StartsWith("Standard") && !style.StartsWith("Office")) || base.Appearance != System.Windows.Forms.Appearance.Normal)
+            bool rightToLeft = this.RightToLeft == RightToLeft.Yes;
+            if ((size == 13 && images == null && !style.StartsWith("Standard") && !style.StartsWith("Office") && !rightToLeft) || base.Appearance != System.Windows.Forms.Appearance.Normal)
                 return;
             System.Drawing.Color color = this.BackColor;
             for (Control parent = this.Parent; color.A < 255 && parent != null; parent = parent.Parent)
@@ -107,6 +109,8 @@ namespace Infragistics.Win.UltraWinEditors
                 e.Graphics.FillRectangle(back, this.ClientRectangle);
             System.Drawing.Rectangle glyph = images != null ? new System.Drawing.Rectangle(new System.Drawing.Point(1, (this.ClientSize.Height - images.GlyphSize.Height) / 2), images.GlyphSize)
                 : new System.Drawing.Rectangle(1, (this.ClientSize.Height - size) / 2, size, size);
+            if (rightToLeft)
+                glyph.X = this.ClientSize.Width - glyph.Width - 1;
             ButtonState state = (this.Enabled ? ButtonState.Normal : ButtonState.Inactive) | (style.StartsWith("Standard") ? 0 : ButtonState.Flat);
             // An image glyph shows its image for the check state and the visual state (disabled, normal, mouse over, pressed).
             System.Drawing.Image image = images == null ? null : images.GetImage(!this.Enabled ? 0 : this.mousePressed ? (this.mouseOver ? 4 : 3) : this.mouseOver ? 2 : 1, this.CheckState);
@@ -121,9 +125,10 @@ namespace Infragistics.Win.UltraWinEditors
                 ControlPaint.DrawMixedCheckBox(e.Graphics, glyph, state | ButtonState.Checked);
             else
                 ControlPaint.DrawCheckBox(e.Graphics, glyph, state | (this.Checked ? ButtonState.Checked : ButtonState.Normal));
-            System.Drawing.Rectangle text = new System.Drawing.Rectangle(glyph.Right + 4, 0, System.Math.Max(0, this.ClientSize.Width - glyph.Right - 4), this.ClientSize.Height);
+            System.Drawing.Rectangle text = rightToLeft ? new System.Drawing.Rectangle(0, 0, System.Math.Max(0, glyph.X - 4), this.ClientSize.Height)
+                : new System.Drawing.Rectangle(glyph.Right + 4, 0, System.Math.Max(0, this.ClientSize.Width - glyph.Right - 4), this.ClientSize.Height);
             TextRenderer.DrawText(e.Graphics, this.Text, this.Font, text, this.Enabled ? this.ForeColor : System.Drawing.SystemColors.GrayText,
-                TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.EndEllipsis);
+                (rightToLeft ? TextFormatFlags.Right : TextFormatFlags.Left) | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.EndEllipsis);
         }
 
         /// <summary>An Office-style check box: a pale blue box with a blue border, a dark blue tick (or square when indeterminate).</summary>

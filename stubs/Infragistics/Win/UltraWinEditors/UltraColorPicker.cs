@@ -8,12 +8,12 @@ namespace Infragistics.Win.UltraWinEditors
 {
     public class UltraColorPicker : Control, ISupportInitialize, IProvidesEmbeddableEditor
     {
-		private EditorWithText embeddableEditor;
+		private EditorWithCombo embeddableEditor;
 
-		/// <summary>The control's editor (a text editor), for a tree or grid that embeds it.</summary>
+		/// <summary>The control's editor (an editor with a drop-down, as the colours drop down), for a tree or grid that embeds it.</summary>
 		EmbeddableEditorBase IProvidesEmbeddableEditor.Editor
 		{
-			get { return this.embeddableEditor ?? (this.embeddableEditor = new EditorWithText()); }
+			get { return this.embeddableEditor ?? (this.embeddableEditor = new EditorWithCombo()); }
 		}
 
         public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();

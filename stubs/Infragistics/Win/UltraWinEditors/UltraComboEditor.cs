@@ -157,8 +157,8 @@ namespace Infragistics.Win.UltraWinEditors
 		public event ItemNotInListEventHandler ItemNotInList;
 
 		/// <summary>Where the list limits the value, text that no item shows raises ItemNotInList (with the value of the selected item)
-		/// before the Validating event; then, where the handler sets RetainFocus, the validation is cancelled (the focus stays on
-		/// the text), else the editor goes back to the item of that last valid value.</summary>
+		/// before the Validating event; then, unless the handler clears RetainFocus (set by default), the validation is cancelled (the
+		/// focus stays on the text), else the editor goes back to the item of that last valid value.</summary>
 		protected override void OnValidating(CancelEventArgs e)
 		{
 			if (this.LimitToList && !string.IsNullOrEmpty(this.Text))
@@ -168,7 +168,7 @@ namespace Infragistics.Win.UltraWinEditors
 					inList |= string.Equals(item.DisplayText, this.Text, StringComparison.CurrentCultureIgnoreCase);
 				if (!inList)
 				{
-					ValidationErrorEventArgs notInList = new ValidationErrorEventArgs { Control = this, InvalidText = this.Text, LastValidValue = this.lastItemValue };
+					ValidationErrorEventArgs notInList = new ValidationErrorEventArgs { Control = this, InvalidText = this.Text, LastValidValue = this.lastItemValue, RetainFocus = true };
 					if (this.ItemNotInList != null)
 						this.ItemNotInList(this, notInList);
 					if (notInList.RetainFocus)

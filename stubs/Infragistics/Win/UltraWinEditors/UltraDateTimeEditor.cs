@@ -8,7 +8,7 @@ namespace Infragistics.Win.UltraWinEditors
 	/// <summary>Value is the picker's date (a date-time, kept within MinDate..MaxDate); setting a new one raises ValueChanged.</summary>
 	public class UltraDateTimeEditor : DateTimePicker, ISupportInitialize, EditorButtonControlBase, IEditorButtonOwner, IProvidesEmbeddableEditor
 	{
-		/// <summary>The control's editor (the mask editor on its value), for a tree or grid that embeds it.</summary>
+		/// <summary>The control's editor (the date editor on its value), for a tree or grid that embeds it.</summary>
 		EmbeddableEditorBase IProvidesEmbeddableEditor.Editor
 		{
 			get { return ((IEditorButtonOwner)this).ButtonEditor; }
@@ -324,7 +324,7 @@ namespace Infragistics.Win.UltraWinEditors
 			{
 				if (this.maskEditor == null)
 				{
-					this.maskEditor = new EditorWithMask();
+					this.maskEditor = new DateTimeEditor();
 					this.maskEditor.Host(this, () => this.Value, v => this.Value = v);
 				}
 				return this.maskEditor;

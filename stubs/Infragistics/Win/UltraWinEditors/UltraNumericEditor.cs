@@ -29,6 +29,14 @@ namespace Infragistics.Win.UltraWinEditors
 		public UltraNumericEditor()
 		{
 			this.OwnButtons();
+			this.releaseWatch.Tick += delegate
+			{
+				if (Control.MouseButtons != MouseButtons.Left)
+				{
+					this.released = true;
+					this.releaseWatch.Stop();
+				}
+			};
 			// The limits are MinValue and MaxValue; a value outside them is kept as set.
 			this.Minimum = decimal.MinValue;
 			this.Maximum = decimal.MaxValue;
@@ -60,7 +68,10 @@ namespace Infragistics.Win.UltraWinEditors
 			}
 		}
 
-		private DateTime heldSince, lastSpin;
+		private DateTime heldSince;
+		// Set as the mouse is let go of a spin button (the watch looks while a spin is held), so the next press starts a hold of its own.
+		private bool released = true;
+		private readonly Timer releaseWatch = new Timer { Interval = 15 };
 
 		/// <summary>
 		/// The steps one spin takes: 1, or AcceleratedSteps while a spin button has been held (the up-down repeats the spin) for
@@ -69,10 +80,12 @@ namespace Infragistics.Win.UltraWinEditors
 		private int SpinSteps()
 		{
 			DateTime now = DateTime.Now;
-			bool held = Control.MouseButtons == MouseButtons.Left && (now - this.lastSpin).TotalMilliseconds < 600;
+			bool held = Control.MouseButtons == MouseButtons.Left && !this.released;
 			if (!held)
 				this.heldSince = now;
-			this.lastSpin = now;
+			this.released = Control.MouseButtons != MouseButtons.Left;
+			if (!this.released)
+				this.releaseWatch.Start();
 			return held && this.SpinButtonIntervalSettings.AccelerationEnabled && (now - this.heldSince).TotalMilliseconds >= this.SpinButtonIntervalSettings.AccelerationThreshold ? AcceleratedSteps : 1;
 		}
 

@@ -297,7 +297,9 @@ namespace Infragistics.Win.UltraWinEditors
                 ValueListItem item = this.items[i];
                 Rectangle line = bounds[i];
                 AppearancePainting.FillBackground(e.Graphics, line, item.Appearance);
-                Rectangle glyph = new Rectangle(line.X + 1, line.Y + (line.Height - this.GlyphSize) / 2, this.GlyphSize, this.GlyphSize);
+                // Right to left, the glyph stands at the line's right, the image and text before it, the alignment mirrored.
+                bool rightToLeft = this.RightToLeft == RightToLeft.Yes;
+                Rectangle glyph = new Rectangle(rightToLeft ? line.Right - this.GlyphSize - 1 : line.X + 1, line.Y + (line.Height - this.GlyphSize) / 2, this.GlyphSize, this.GlyphSize);
                 bool isChecked = i == this.CheckedIndex;
                 // An image glyph shows its image for the item's check state and visual state (disabled, normal, mouse over, pressed).
                 Image glyphImage = images == null ? null : images.GetImage(!this.Enabled ? 0 : i == this.pressedIndex ? (i == this.hotIndex ? 4 : 3) : i == this.hotIndex ? 2 : 1, isChecked);
@@ -308,15 +310,18 @@ namespace Infragistics.Win.UltraWinEditors
                 }
                 else
                     DrawGlyph(e.Graphics, glyph, this.GlyphInfo, isChecked, this.Enabled, i == this.hotIndex);
-                int left = glyph.Right + 4 + this.TextIndentation;
+                int left = glyph.Right + 4 + this.TextIndentation, right = glyph.X - 4 - this.TextIndentation;
                 Image image = item.Appearance.Image as Image;
                 if (image != null)
                 {
-                    e.Graphics.DrawImage(image, left, line.Y + (line.Height - image.Height) / 2, image.Width, image.Height);
+                    e.Graphics.DrawImage(image, rightToLeft ? right - image.Width : left, line.Y + (line.Height - image.Height) / 2, image.Width, image.Height);
                     left += image.Width + 2;
+                    right -= image.Width + 2;
                 }
-                Rectangle text = new Rectangle(left, line.Y, System.Math.Max(0, line.Right - left), line.Height);
+                Rectangle text = rightToLeft ? new Rectangle(line.X, line.Y, System.Math.Max(0, right - line.X), line.Height) : new Rectangle(left, line.Y, System.Math.Max(0, line.Right - left), line.Height);
                 HAlign align = item.Appearance.TextHAlign != HAlign.Default ? item.Appearance.TextHAlign : own != null ? own.TextHAlign : HAlign.Default;
+                if (rightToLeft)
+                    align = align == HAlign.Center ? align : align == HAlign.Right ? HAlign.Left : HAlign.Right;
                 Color fore = !this.Enabled ? SystemColors.GrayText : !item.Appearance.ForeColor.IsEmpty ? item.Appearance.ForeColor
                     : own != null && !own.ForeColor.IsEmpty ? own.ForeColor : this.ForeColor;
                 using (Font itemFont = this.CreateItemFont(item))

@@ -17,7 +17,21 @@ namespace Infragistics.Win.UltraWinEditors
 		{
 		}
 
-		public new Infragistics.Win.Appearance Appearance { get; set; } = new Infragistics.Win.Appearance();
+		private Infragistics.Win.Appearance appearance = new Infragistics.Win.Appearance();
+
+		/// <summary>The button's colour: its appearance's back colour laid over its own.</summary>
+		public override System.Drawing.Color BackColor
+		{
+			get { return AppearancePainting.Tint(base.BackColor, this.appearance); }
+			set { base.BackColor = value; }
+		}
+
+		/// <summary>The button's look: its back colour tints the button (its alpha letting the colour under it show).</summary>
+		public new Infragistics.Win.Appearance Appearance
+		{
+			get { return this.appearance; }
+			set { this.appearance = value; this.Invalidate(true); }
+		}
 
 		public bool UseAppStyling { get; set; } = true;
 

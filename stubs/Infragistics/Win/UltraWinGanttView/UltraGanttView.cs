@@ -1,7 +1,8 @@
 // Stand-in for the vendor control library (not its code): a Gantt view of a project's tasks, plainly drawn: on the left a grid of the
 // tasks (a tree whose summary tasks expand and collapse; the columns visible by their settings, in their visible positions, movable by
 // dragging a header; a row selector column whose header is drawn as RowSelectorHeaderStyle says; the selected task under the selection
-// overlay; cells edited on a double click where the task settings allow), a splitter, and on the right a chart: a header of days in the
+// overlay; cells edited on a double click where the task settings allow; the task dialog on a double click on a row selector or under the
+// rows), a splitter, and on the right a chart: a header of days in the
 // additional interval's header text format, each day ColumnWidth wide, and a bar a task (its percent complete inside, a bracket for a
 // summary task, a diamond for a milestone, an arrow at its deadline, its BarTextRight text after it, lines to its predecessors); bars
 // are dragged (moved, resized, percent complete) as AllowedDragActions and the task settings allow. It repaints when its tasks or
@@ -627,11 +628,19 @@ namespace Infragistics.Win.UltraWinGanttView
 			this.Invalidate();
 		}
 
-		/// <summary>A double click on a grid cell whose field the task settings let the user edit puts a text box over it.</summary>
+		/// <summary>A double click on a row's selector opens the task dialog on its task, one on the grid's empty area under the rows on a new
+		/// task (the vendor's AutoDisplayTaskDialog default), unless the task settings turn editing off; one on a grid cell whose field the task
+		/// settings let the user edit puts a text box over it.</summary>
 		protected override void OnMouseDoubleClick(MouseEventArgs e)
 		{
 			base.OnMouseDoubleClick(e);
 			int row = this.RowAt(e.Location), left;
+			if (e.X < this.GridWidth && e.Y >= this.HeaderHeight && (row < 0 || e.X < SelectorWidth))
+			{
+				if (this.TaskSettings.Enabled != DefaultableBoolean.False)
+					this.DisplayTaskDialog(row < 0 ? null : this.ShownRows()[row].Key);
+				return;
+			}
 			int column = this.ColumnAt(e.X, out left);
 			if (e.X >= this.GridWidth)
 				column = -1;
@@ -653,6 +662,23 @@ namespace Infragistics.Win.UltraWinGanttView
 			this.Controls.Add(this.editor);
 			this.editor.Focus();
 			this.editor.SelectAll();
+		}
+
+		/// <summary>Shows the task dialog on the task, or on a new task of the project (a day long from the project's start) that joins the
+		/// calendar on OK. The dialog finds tasks by the row numbers the grid shows, so the tasks take them first.</summary>
+		private void DisplayTaskDialog(Task task)
+		{
+			List<Task> all = this.AllTasks();
+			for (int i = 0; i < all.Count; i++)
+				all[i].RowNumber = i + 1;
+			Project project = this.Project ?? this.CalendarInfo.Projects.UnassignedProject;
+			Task current = task ?? new Task { Name = string.Empty, StartDateTime = project.StartDate == DateTime.MinValue ? DateTime.Today : project.StartDate, Duration = TimeSpan.FromDays(1), Project = project, CalendarInfo = this.CalendarInfo, RowNumber = all.Count + 1 };
+			using (TaskDialog dialog = new TaskDialog { CurrentTask = current, ExistingTask = task, CalendarInfo = this.CalendarInfo })
+			{
+				if (dialog.ShowDialog(this) == DialogResult.OK && task == null)
+					this.CalendarInfo.Tasks.Add(current);
+			}
+			this.Invalidate();
 		}
 
 		/// <summary>Ends the cell edit: with commit a value its field takes is written to the task (a duration and percent as numbers, dates as dates, an empty deadline none).</summary>

@@ -3,7 +3,20 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class BandHeader : HeaderBase
 	{
-		public TextOrientationInfo TextOrientation { get; set; }
+		private TextOrientationInfo textOrientation;
+
+		/// <summary>A change redraws the band's grid.</summary>
+		public TextOrientationInfo TextOrientation
+		{
+			get { return this.textOrientation; }
+			set
+			{
+				this.textOrientation = value;
+				if (this.band.Layout != null && this.band.Layout.Grid != null)
+					this.band.Layout.Grid.Invalidate();
+			}
+		}
+
 		private readonly UltraGridBand band;
 
 		internal BandHeader(UltraGridBand band)

@@ -205,6 +205,13 @@ namespace Infragistics.Win.UltraWinGrid
 						? (descending ? items.OrderByDescending(value, comparer) : items.OrderBy(value, comparer))
 						: (descending ? ordered.ThenByDescending(value, comparer) : ordered.ThenBy(value, comparer));
 				}
+				// Rows grouped by their first characters then keep the column's order by the full value inside their group.
+				foreach (UltraGridColumn column in groupBy.Where(c => c.GroupByMode >= GroupByMode.FirstCharacter && c.GroupByMode <= GroupByMode.First4Characters))
+				{
+					UltraGridColumn sortColumn = column;
+					System.Func<object, object> full = item => this.FindRow(item).Cells[sortColumn].Value;
+					ordered = column.SortIndicator == SortIndicator.Descending ? ordered.ThenByDescending(full, Comparer<object>.Create(CompareValues)) : ordered.ThenBy(full, Comparer<object>.Create(CompareValues));
+				}
 				this.sortedItems = ordered.ToList();
 				this.sortedKey = key;
 				return this.sortedItems;

@@ -4,6 +4,8 @@ namespace Infragistics.Win.UltraWinGrid
 	public enum SupportDataErrorInfo
 	{
 		None,
+		RowsOnly,
+		CellsOnly,
 		RowsAndCells
 	}
 }

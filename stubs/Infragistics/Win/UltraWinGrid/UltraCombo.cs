@@ -73,9 +73,11 @@ namespace Infragistics.Win.UltraWinGrid
 			if (at.Y + height > form.ClientSize.Height && at.Y - under.Height - height >= 0)
 				at.Y -= under.Height + height;
 			list.Bounds = new System.Drawing.Rectangle(at.X, at.Y, Math.Max(under.Width, width), height);
-			list.ActiveRow = active;
 			list.Visible = list.Rows.Count > 0;
 			list.BringToFront();
+			// The list's first paint finds whether its horizontal bar takes room from the rows: the row is scrolled into view after it.
+			list.Update();
+			list.ActiveRow = active;
 		}
 
 		/// <summary>Whether the message is a mouse press on the owner's form elsewhere than on the owner or the list (one that closes the open list).</summary>

@@ -27,12 +27,29 @@ namespace Infragistics.Win.UltraWinGrid
 				this.Invalidate();
 		}
 
+		/// <summary>Paints the grid (PaintFaded) on one layout of the lines, as a press does, unless the paint asks for another redraw.</summary>
+		protected override void OnPaint(PaintEventArgs e)
+		{
+			bool held = this.holdsLines;
+			this.holdsLines = true;
+			try
+			{
+				this.PaintFaded(e);
+			}
+			finally
+			{
+				this.holdsLines = held;
+				if (!held)
+					this.heldLines = null;
+			}
+		}
+
 		/// <summary>
 		/// An alpha level between 1 and 254 on the layout's appearance draws the rows that much opaque over the background
 		/// picture (1: the picture alone shows, 255 or unset: the rows as they are), unless the appearance's foreground alpha
 		/// is Opaque (the level then fades none of the rows' text).
 		/// </summary>
-		protected override void OnPaint(PaintEventArgs e)
+		private void PaintFaded(PaintEventArgs e)
 		{
 			short alpha = this.displayLayout.Appearance.AlphaLevel;
 			if (alpha <= 0 || alpha >= 255 || this.displayLayout.Appearance.ForegroundAlpha == Alpha.Opaque || this.ClientSize.Width <= 0 || this.ClientSize.Height <= 0)

@@ -1,6 +1,6 @@
 // Stand-in for the vendor control library (not its code): band headers (the rest of the grid is in UltraGrid.cs). A band whose
 // HeaderVisible is set shows a line above its column (and group) headers or its card area, across its columns, with its header's caption (the
-// band's key until a caption is set). EditHeader finds a band or group header's place here to put its edit box over it. Where the layout's
+// band's key until a caption is set), turned by its TextOrientation on as many lines as it needs. EditHeader finds a band or group header's place here to put its edit box over it. Where the layout's
 // BandExpansionIndicators shows them, each child band under an expanded row has a line of its own with its caption and an expansion
 // indicator that shows and hides the band's rows there (hidden at first).
 using System.Collections.Generic;
@@ -14,8 +14,12 @@ namespace Infragistics.Win.UltraWinGrid
 	{
 		private void AddBandHeaderLine(RowsCollection rows, List<object> lines)
 		{
-			if (rows.Band.HeaderVisible)
-				lines.Add(new BandHeaderLine(rows));
+			if (!rows.Band.HeaderVisible)
+				return;
+			// A turned caption (the header's TextOrientation) takes as many lines as its turned text is high.
+			BandHeaderLine line = new BandHeaderLine(rows);
+			for (int count = this.CaptionLines(rows.Band.Header, 0, false); count > 0; count--)
+				lines.Add(line);
 		}
 
 		/// <summary>The caption a band or group header shows: its caption, else its band's or group's key.</summary>
@@ -42,10 +46,16 @@ namespace Infragistics.Win.UltraWinGrid
 			BandHeaderLine line = lines[index] as BandHeaderLine;
 			if (line == null)
 				return false;
+			if (index > 0 && lines[index - 1] == line)
+				return true;
 			Rectangle r = this.BandHeaderBounds(line.Rows.Band, this.LineTop(index));
+			r.Height = HeaderLineCount(lines, index) * this.LineHeight;
 			graphics.FillRectangle(SystemBrushes.Control, r);
 			graphics.DrawRectangle(SystemPens.ControlDark, r.X, r.Y, r.Width - 1, r.Height - 1);
-			TextRenderer.DrawText(graphics, ShownCaption(line.Rows.Band.Header), this.Font, r, SystemColors.ControlText, (flags & ~TextFormatFlags.Left) | TextFormatFlags.HorizontalCenter);
+			if (!TextOrientationInfo.Horizontal.Equals(line.Rows.Band.Header.TextOrientationResolved))
+				DrawTurnedCaption(graphics, line.Rows.Band.Header, this.Font, r, SystemColors.ControlText);
+			else
+				TextRenderer.DrawText(graphics, ShownCaption(line.Rows.Band.Header), this.Font, r, SystemColors.ControlText, (flags & ~TextFormatFlags.Left) | TextFormatFlags.HorizontalCenter);
 			return true;
 		}
 

@@ -169,7 +169,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (!card.CompressButton.IsEmpty && Moved(card.CompressButton, top).Contains(point))
 				card.Row.IsCardCompressed = !card.Row.IsCardCompressed;
 			this.ActiveRow = card.Row;
-			this.SelectRowOnClick(card.Row);
+			this.SelectRowOnClick(card.Row, Control.ModifierKeys);
 			this.Invalidate();
 			return true;
 		}
@@ -275,6 +275,9 @@ namespace Infragistics.Win.UltraWinGrid
 			TextFormatFlags flags = TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix;
 			Color cellBack = pick(o => o.CellAppearance, a => a.BackColor, SystemColors.Window);
 			bool merged = band.CardSettings.Style == CardStyle.MergedLabels;
+			// The labels take the band's, else the layout's header appearance (colours, bold ...).
+			Color labelBack = pick(o => o.HeaderAppearance, a => a.BackColor, SystemColors.Control);
+			Font labelFont = new[] { band.Override.HeaderAppearance, layout.HeaderAppearance }.Select(a => AppearancePainting.CreateFont(this.Font, a.FontData)).FirstOrDefault(f => f != null);
 			foreach (UltraGridCardArea.Card card in area.Cards)
 			{
 				Rectangle bounds = Moved(card.Bounds, top);
@@ -303,23 +306,25 @@ namespace Infragistics.Win.UltraWinGrid
 					TextRenderer.DrawText(graphics, UltraGridCardArea.CaptionText(card.Row), this.Font, text, captionFore, flags);
 				}
 				if (merged && card.Labels.Count > 0)
-					graphics.FillRectangle(SystemBrushes.Control, Rectangle.Union(Moved(card.Labels[0].Value, top), Moved(card.Labels[card.Labels.Count - 1].Value, top)));
+					using (Brush back = new SolidBrush(labelBack))
+						graphics.FillRectangle(back, Rectangle.Union(Moved(card.Labels[0].Value, top), Moved(card.Labels[card.Labels.Count - 1].Value, top)));
 				for (int i = 0; i < card.Labels.Count; i++)
 				{
 					Rectangle label = Moved(card.Labels[i].Value, top);
 					Rectangle value = Moved(card.Values[i].Value, top);
 					if (!merged)
 					{
-						graphics.FillRectangle(SystemBrushes.Control, label);
+						using (Brush back = new SolidBrush(labelBack))
+							graphics.FillRectangle(back, label);
 						graphics.DrawRectangle(SystemPens.ControlDark, label.X, label.Y, label.Width - 1, label.Height - 1);
 					}
-					TextRenderer.DrawText(graphics, card.Labels[i].Key.Header.Caption, this.Font, Rectangle.Inflate(label, -3, 0), SystemColors.ControlText, flags);
+					TextRenderer.DrawText(graphics, card.Labels[i].Key.Header.Caption, labelFont ?? this.Font, Rectangle.Inflate(label, -3, 0), pick(o => o.HeaderAppearance, a => a.ForeColor, SystemColors.ControlText), flags);
 					UltraGridCell cell = card.Row.Cells[card.Values[i].Key];
 					bool cellSelected = this.selected.Cells.Contains(cell);
 					if (cellSelected)
 						graphics.FillRectangle(SystemBrushes.Highlight, value);
 					Color fore = cell.HasAppearance && !cell.Appearance.ForeColor.IsEmpty ? cell.Appearance.ForeColor
-						: cell.Column.HasCellAppearance && !cell.Column.CellAppearance.ForeColor.IsEmpty ? cell.Column.CellAppearance.ForeColor : this.ForeColor;
+						: cell.Column.HasCellAppearance && !cell.Column.CellAppearance.ForeColor.IsEmpty ? cell.Column.CellAppearance.ForeColor : this.OverrideForeColor(band);
 					TextRenderer.DrawText(graphics, cell.Text, this.Font, Rectangle.Inflate(value, -3, 0), cellSelected ? SystemColors.HighlightText : fore, flags);
 					graphics.DrawLine(SystemPens.ControlLight, value.Left, value.Bottom - 1, value.Right - 1, value.Bottom - 1);
 					if (cell == this.activeCell)
@@ -327,6 +332,8 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 				graphics.DrawRectangle(highlighted && card.Caption.IsEmpty ? SystemPens.Highlight : SystemPens.ControlDarkDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
 			}
+			if (labelFont != null)
+				labelFont.Dispose();
 			// An area without its bar has none to draw (an empty rectangle moved below the top is no longer empty).
 			if (area.Scrollbar.IsEmpty)
 				return;

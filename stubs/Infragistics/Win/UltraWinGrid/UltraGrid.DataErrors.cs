@@ -1,5 +1,5 @@
 // Stand-in for the vendor control library (not its code): the grid's data errors (the rest of the grid is in UltraGrid.cs).
-// Where the band's or the layout's SupportDataErrorInfo shows them, a cell whose column has an error text in its row's
+// Where the band's or the layout's SupportDataErrorInfo shows them (cells' errors, rows' or both), a cell whose column has an error text in its row's
 // DataErrorInfo is drawn in the DataErrorCellAppearance colours with an error mark at its right end, and a row with a row error
 // in the DataErrorRowAppearance colours, its row selector in the DataErrorRowSelectorAppearance colour with the mark. The mouse
 // resting on a marked cell or row selector shows the error text in a tip.
@@ -19,17 +19,17 @@ namespace Infragistics.Win.UltraWinGrid
 			this.MouseLeave += (s, e) => this.ShowDataErrorTip(null, Point.Empty);
 		}
 
-		/// <summary>Whether the band's (else the layout's) SupportDataErrorInfo shows data errors.</summary>
-		private bool ShowsDataErrors(UltraGridBand band)
+		/// <summary>Whether the band's (else the layout's) SupportDataErrorInfo shows the data errors of that part (RowsOnly: rows', CellsOnly: cells').</summary>
+		private bool ShowsDataErrors(UltraGridBand band, SupportDataErrorInfo part)
 		{
 			SupportDataErrorInfo support = band != null && band.Override.SupportDataErrorInfo != SupportDataErrorInfo.None ? band.Override.SupportDataErrorInfo : this.displayLayout.Override.SupportDataErrorInfo;
-			return support != SupportDataErrorInfo.None;
+			return support == part || support == SupportDataErrorInfo.RowsAndCells;
 		}
 
 		/// <summary>The error text of the cell's column in its row where the grid shows data errors (null: none).</summary>
 		private string CellDataError(UltraGridCell cell)
 		{
-			if (cell.Row.ListObject == null || cell.Row.IsGroupByRow || !this.ShowsDataErrors(cell.Row.Band))
+			if (cell.Row.ListObject == null || cell.Row.IsGroupByRow || !this.ShowsDataErrors(cell.Row.Band, SupportDataErrorInfo.CellsOnly))
 				return null;
 			string error = cell.Row.DataErrorInfo.GetColumnError(cell.Column.Key);
 			return string.IsNullOrEmpty(error) ? null : error;
@@ -38,7 +38,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The row's error text where the grid shows data errors (null: none).</summary>
 		private string RowDataError(UltraGridRow row)
 		{
-			if (row.ListObject == null || row.IsGroupByRow || !this.ShowsDataErrors(row.Band))
+			if (row.ListObject == null || row.IsGroupByRow || !this.ShowsDataErrors(row.Band, SupportDataErrorInfo.RowsOnly))
 				return null;
 			string error = row.DataErrorInfo.RowError;
 			return string.IsNullOrEmpty(error) ? null : error;

@@ -50,7 +50,7 @@ namespace Infragistics.Win.UltraWinGrid
 				trigger = this.BandOverride(column.Band).FilterEvaluationTrigger;
 			if (trigger == FilterEvaluationTrigger.Default)
 				trigger = this.displayLayout.Override.FilterEvaluationTrigger;
-			return trigger == FilterEvaluationTrigger.Default ? FilterEvaluationTrigger.OnEnterKeyOrLeaveCell : trigger;
+			return trigger == FilterEvaluationTrigger.Default ? FilterEvaluationTrigger.OnCellValueChange : trigger;
 		}
 
 		private FilterOperandStyle GetFilterOperandStyle(UltraGridColumn column)

@@ -123,7 +123,7 @@ namespace Infragistics.Win.UltraWinGrid
 		internal void AddGroupByRowElements(UIElement gridElement)
 		{
 			List<object> lines = this.GetLines();
-			for (int i = 0; i < lines.Count; i++)
+			for (int i = 0; i < lines.Count; i = this.NextLineInView(lines, i + 1))
 			{
 				int y = this.LineTop(i);
 				UltraGridGroupByRow row = lines[i] as UltraGridGroupByRow;

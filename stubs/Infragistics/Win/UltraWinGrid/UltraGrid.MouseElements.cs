@@ -5,6 +5,7 @@
 using System;
 using System.Collections.Generic;
 using System.Drawing;
+using System.Linq;
 
 namespace Infragistics.Win.UltraWinGrid
 {
@@ -44,7 +45,7 @@ namespace Infragistics.Win.UltraWinGrid
 			for (int i = same; i < chain.Count; i++)
 				if (this.MouseEnterElement != null)
 					this.MouseEnterElement(this, new UIElementEventArgs(chain[i]));
-			this.Invalidate();
+			this.Redraw();
 		}
 
 		/// <summary>The colour a row's appearance sets, else a fixed row's fixed row appearances, else its band's or the layout's alternate row appearance on every second row (Empty: none).</summary>
@@ -60,7 +61,7 @@ namespace Infragistics.Win.UltraWinGrid
 			return color;
 		}
 
-		/// <summary>The back colour of the cell's appearance, else its hot track colour, else its data error colour, else its value-based appearance, else its column's cell appearance, else a fixed column's fixed cell appearance, else its row's (Empty: none).</summary>
+		/// <summary>The back colour of the cell's appearance, else its hot track colour, else its data error colour, else its value-based appearance, else its column's cell appearance, else a fixed column's fixed cell appearance, else its row's, else the band's or the layout's cell appearance (Empty: none).</summary>
 		private Color CellBackColor(UltraGridCell cell, Appearance valueAppearance)
 		{
 			if (cell.HasAppearance && !cell.Appearance.BackColor.IsEmpty)
@@ -79,22 +80,41 @@ namespace Infragistics.Win.UltraWinGrid
 			if (!fixedBack.IsEmpty)
 				return fixedBack;
 			Color rowColor = this.RowColor(cell.Row, true);
-			return rowColor.IsEmpty ? this.AlphaLevelBackColor(cell.Row.Band, o => o.CellAppearance, SystemColors.Window) : rowColor;
+			return rowColor.IsEmpty ? this.OverrideBackColor(cell.Row.Band, o => o.CellAppearance, SystemColors.Window) : rowColor;
 		}
 
 		/// <summary>
-		/// Where the band's, else the layout's override appearance (part) takes its alpha level for its back colour, that back colour
-		/// (else the default) at that level, so a background picture shows through; Empty otherwise.
+		/// The back colour the band's, else the layout's override appearance (part) sets (else the default where it takes its alpha level),
+		/// at its alpha level where it takes one, so a background picture shows through; Empty where neither sets one.
 		/// </summary>
-		private Color AlphaLevelBackColor(UltraGridBand band, Func<UltraGridOverride, Appearance> part, Color defaultBack)
+		private Color OverrideBackColor(UltraGridBand band, Func<UltraGridOverride, Appearance> part, Color defaultBack)
 		{
 			foreach (UltraGridOverride settings in new[] { band.Override, this.displayLayout.Override })
 			{
 				Appearance appearance = settings == null ? null : part(settings);
 				if (appearance != null && appearance.BackColorAlpha == Alpha.UseAlphaLevel && appearance.AlphaLevel > 0)
 					return Color.FromArgb(Math.Min(255, (int)appearance.AlphaLevel), appearance.BackColor.IsEmpty ? defaultBack : appearance.BackColor);
+				if (appearance != null && !appearance.BackColor.IsEmpty)
+					return appearance.BackColor;
 			}
 			return Color.Empty;
+		}
+
+		/// <summary>The text colour the band's, else the layout's override cell appearance, else their row appearance sets; else the grid's.</summary>
+		private Color OverrideForeColor(UltraGridBand band)
+		{
+			Color fore = new[] { band.Override.CellAppearance, this.displayLayout.Override.CellAppearance, band.Override.RowAppearance, this.displayLayout.Override.RowAppearance }
+				.Select(a => a.ForeColor).FirstOrDefault(c => !c.IsEmpty);
+			return fore.IsEmpty ? this.ForeColor : fore;
+		}
+
+		/// <summary>The colour as the cell's own appearance's alpha setting (which) draws it: at its alpha level, not at all (Transparent), or opaque.</summary>
+		private static Color CellAlphaColor(UltraGridCell cell, Func<Appearance, Alpha> which, Color color)
+		{
+			Alpha alpha = cell.HasAppearance && !color.IsEmpty ? which(cell.Appearance) : Alpha.Default;
+			if (alpha == Alpha.UseAlphaLevel && cell.Appearance.AlphaLevel > 0)
+				return Color.FromArgb(Math.Min(255, (int)cell.Appearance.AlphaLevel), color);
+			return alpha == Alpha.Transparent ? Color.FromArgb(0, color) : alpha == Alpha.Opaque ? Color.FromArgb(255, color) : color;
 		}
 
 		/// <summary>The appearance the column's value-based appearance gives the cell's value (null where none applies).</summary>
@@ -190,7 +210,7 @@ namespace Infragistics.Win.UltraWinGrid
 					graphics.DrawRectangle(pen, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
 		}
 
-		/// <summary>The line under a row of a band whose AutoPreviewEnabled is on: the text of the band's AutoPreviewField cell.</summary>
+		/// <summary>The line under a row of a band whose AutoPreviewEnabled is on: the row's preview text (AutoPreviewText).</summary>
 		private sealed class AutoPreviewLine
 		{
 			public AutoPreviewLine(UltraGridRow row)
@@ -208,6 +228,13 @@ namespace Infragistics.Win.UltraWinGrid
 				lines.Add(new AutoPreviewLine(row));
 		}
 
+		/// <summary>A row's preview text: its band's AutoPreviewField cell's text, else (no such field) the row's Description.</summary>
+		internal static string AutoPreviewText(UltraGridRow row)
+		{
+			string field = row.Band.AutoPreviewField;
+			return !string.IsNullOrEmpty(field) && row.Band.Columns.Exists(field) ? row.Cells[field].Text : row.Description ?? string.Empty;
+		}
+
 		/// <summary>Draws a preview line (false for any other line): the preview text under the row's cells, in the row's, else the layout's preview appearance.</summary>
 		private bool DrawAutoPreviewLine(Graphics graphics, object line, int y, System.Windows.Forms.TextFormatFlags flags)
 		{
@@ -215,8 +242,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (preview == null)
 				return false;
 			UltraGridRow row = preview.Row;
-			string field = row.Band.AutoPreviewField;
-			string text = !string.IsNullOrEmpty(field) && row.Band.Columns.Exists(field) ? row.Cells[field].Text : string.Empty;
+			string text = AutoPreviewText(row);
 			int left = this.RowIndent(row.Band) + this.RowSelectorWidth(row.Band);
 			Rectangle bounds = new Rectangle(left, y, Math.Max(0, this.ClientSize.Width - left), this.LineHeight);
 			Appearance own = row.PreviewAppearance, layout = this.displayLayout.Override.RowPreviewAppearance;
@@ -226,6 +252,7 @@ namespace Infragistics.Win.UltraWinGrid
 				using (Brush brush = new SolidBrush(back))
 					graphics.FillRectangle(brush, bounds);
 			System.Windows.Forms.TextRenderer.DrawText(graphics, text, this.Font, Rectangle.Inflate(bounds, -3 - BandIndent, 0), fore, flags);
+			this.DrawCreatedElements(graphics, this.CreatedElement(typeof(RowAutoPreviewUIElement), row));
 			return true;
 		}
 
@@ -233,7 +260,7 @@ namespace Infragistics.Win.UltraWinGrid
 		internal void AddRowPartElements(UIElement gridElement)
 		{
 			List<object> lines = this.GetLines();
-			for (int i = 0; i < lines.Count; i++)
+			for (int i = 0; i < lines.Count; i = this.NextLineInView(lines, i + 1))
 			{
 				int y = this.LineTop(i);
 				if (y + this.LineHeight < 0 || y > this.ClientSize.Height)
@@ -247,10 +274,20 @@ namespace Infragistics.Win.UltraWinGrid
 				{
 					int left = this.RowIndent(row.Band) + selector;
 					RowAutoPreviewUIElement element = new RowAutoPreviewUIElement(gridElement) { PrimaryContext = row, Rect = new Rectangle(left, y, Math.Max(0, this.ClientSize.Width - left), this.LineHeight) };
-					string field = row.Band.AutoPreviewField;
-					TextUIElement text = new TextUIElement(element, !string.IsNullOrEmpty(field) && row.Band.Columns.Exists(field) ? row.Cells[field].Text : string.Empty);
-					text.Rect = Rectangle.Inflate(element.Rect, -3 - BandIndent, 0);
-					element.ChildElements.Add(text);
+					// A creation filter is given the preview element and its text element, to whose children it may add (e.g. a button).
+					if (this.CreationFilter == null || !this.CreationFilter.BeforeCreateChildElements(element))
+					{
+						TextUIElement text = new TextUIElement(element, AutoPreviewText(row));
+						text.Rect = Rectangle.Inflate(element.Rect, -3 - BandIndent, 0);
+						element.ChildElements.Add(text);
+						if (this.CreationFilter != null)
+						{
+							this.CreationFilter.BeforeCreateChildElements(text);
+							this.CreationFilter.AfterCreateChildElements(text);
+						}
+					}
+					if (this.CreationFilter != null)
+						this.CreationFilter.AfterCreateChildElements(element);
 					gridElement.ChildElements.Add(element);
 					continue;
 				}

@@ -77,11 +77,12 @@ namespace Infragistics.Win.UltraWinGrid
 			return object.Equals(item.DataValue, value) || (item.DataValue != null && value != null && !(value is System.DBNull) && item.DataValue.ToString() == value.ToString());
 		}
 
-		private void DrawOptionSet(Graphics graphics, Infragistics.Win.UltraWinEditors.UltraOptionSet optionSet, Rectangle cellBounds, object value, Color fore)
+		/// <summary>Draws the items laid out in the whole cell (WholeCellBounds), within its shown part.</summary>
+		private void DrawOptionSet(Graphics graphics, Infragistics.Win.UltraWinEditors.UltraOptionSet optionSet, Rectangle cellBounds, Rectangle wholeBounds, object value, Color fore)
 		{
 			Region clip = graphics.Clip;
 			graphics.SetClip(cellBounds, System.Drawing.Drawing2D.CombineMode.Intersect);
-			foreach (KeyValuePair<ValueListItem, Rectangle> item in this.OptionSetItemBounds(optionSet, cellBounds))
+			foreach (KeyValuePair<ValueListItem, Rectangle> item in this.OptionSetItemBounds(optionSet, wholeBounds))
 			{
 				Rectangle r = item.Value;
 				ControlPaint.DrawRadioButton(graphics, r.X, r.Y + (r.Height - this.GlyphSize) / 2, this.GlyphSize, this.GlyphSize, ButtonState.Flat | (IsItemValue(item.Key, value) ? ButtonState.Checked : ButtonState.Normal));
@@ -93,7 +94,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Gives the cell the value of its option set's item under the last press (the next item's where the press was not in the cell); false where none is picked.</summary>
 		private bool PickOptionSetItem(UltraGridCell cell, Infragistics.Win.UltraWinEditors.UltraOptionSet optionSet, Rectangle cellBounds)
 		{
-			List<KeyValuePair<ValueListItem, Rectangle>> items = this.OptionSetItemBounds(optionSet, cellBounds);
+			List<KeyValuePair<ValueListItem, Rectangle>> items = this.OptionSetItemBounds(optionSet, this.WholeCellBounds(cell.Column, cellBounds));
 			ValueListItem picked = null;
 			if (cellBounds.Contains(this.mouseDownPoint))
 			{
@@ -110,6 +111,18 @@ namespace Infragistics.Win.UltraWinGrid
 			this.CommitCellValue(cell, picked.DataValue);
 			this.Invalidate();
 			return true;
+		}
+
+		/// <summary>The whole of the column's cell whose shown part is cellBounds: of a cell scrolled partly under the left edge GetCellBounds gives only the part in view.</summary>
+		private Rectangle WholeCellBounds(UltraGridColumn column, Rectangle cellBounds)
+		{
+			if (this.hScrollOffset == 0 || cellBounds.Width >= column.Width)
+				return cellBounds;
+			int saved = this.hScrollOffset;
+			this.hScrollOffset = 0;
+			Rectangle whole = this.GetCellBounds(column.Band, cellBounds.Y).Find(k => k.Key == column).Value;
+			this.hScrollOffset = saved;
+			return whole.X - saved < cellBounds.X && whole.Width > cellBounds.Width ? new Rectangle(whole.X - saved, cellBounds.Y, whole.Width, cellBounds.Height) : cellBounds;
 		}
 
 		/// <summary>Clears the picks of the picked cell's column in the other rows its style groups it with.</summary>

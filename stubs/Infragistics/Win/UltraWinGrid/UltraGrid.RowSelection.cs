@@ -53,7 +53,7 @@ namespace Infragistics.Win.UltraWinGrid
 				return false;
 			this.EndCellEdit(true);
 			this.ActiveRow = row;
-			this.SelectRowByClick(row);
+			this.SelectRowByClick(row, Control.ModifierKeys);
 			this.Invalidate();
 			return true;
 		}
@@ -72,22 +72,22 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 				return false;
 			}
-			this.SelectRowByClick(cell.Row);
+			this.SelectRowByClick(cell.Row, Control.ModifierKeys);
 			return keys;
 		}
 
-		/// <summary>Where the layout's click selects rows, the row a key or a card click makes active is selected as a click on it selects it.</summary>
-		private void SelectRowOnClick(UltraGridRow row)
+		/// <summary>Where the layout's click selects rows, the row a key or a card click makes active is selected as a click on it with those modifier keys selects it.</summary>
+		private void SelectRowOnClick(UltraGridRow row, Keys keys)
 		{
 			if (this.displayLayout.Override.CellClickAction == CellClickAction.RowSelect)
-				this.SelectRowByClick(row);
+				this.SelectRowByClick(row, keys);
 		}
 
 		/// <summary>Selects the clicked row as the band's SelectTypeRow allows, by the Ctrl and Shift keys (raising BeforeSelectChange, whose cancel keeps the selection, then AfterSelectChange).</summary>
-		private void SelectRowByClick(UltraGridRow row)
+		private void SelectRowByClick(UltraGridRow row, Keys keys)
 		{
 			SelectType type = row.Band.Override.SelectTypeRow != SelectType.Default ? row.Band.Override.SelectTypeRow : this.displayLayout.Override.SelectTypeRow;
-			Keys keys = type == SelectType.Single ? Keys.None : Control.ModifierKeys;
+			keys = type == SelectType.Single ? Keys.None : keys;
 			bool control = (keys & Keys.Control) != 0, shift = (keys & Keys.Shift) != 0 && this.rowRangeAnchor != null && this.rowRangeAnchor.Band == row.Band;
 			if (type == SelectType.None || row.ListObject == null || (!control && !shift && this.selected.Rows.Count == 1 && this.selected.Rows[0] == row)
 				|| this.OnBeforeSelectChange(new BeforeSelectChangeEventArgs(typeof(UltraGridRow))))

@@ -33,7 +33,9 @@ namespace Infragistics.Win.UltraWinGrid
 					if (this.scrollOffset == this.vScrollBar.Value)
 						return;
 					this.EndCellEdit(true);
-					this.scrollOffset = this.vScrollBar.Value;
+					// A step up that lands inside a line goes back to that line's top (GetLines would move it on to the next line's, where it came from).
+					int top = Array.BinarySearch(this.spaceTops, this.vScrollBar.Value + this.FixedTopHeight);
+					this.scrollOffset = this.vScrollBar.Value < this.scrollOffset && top < -1 ? this.spaceTops[~top - 1] - this.FixedTopHeight : this.vScrollBar.Value;
 					this.Invalidate();
 				};
 				this.Controls.Add(this.vScrollBar);

@@ -279,6 +279,9 @@ namespace Infragistics.Win.UltraWinGrid
 					cell.Row.Update();
 					target = cell.Row.ParentCollection.TemplateAddRow.Cells[columns[0]];
 				}
+				// Tab from the last cell of the last row goes on to the add row (of rows that aren't a group's).
+				else if (action == UltraGridAction.NextCellByTab && column == lastColumn && next == null && cell.Row.ListObject != null && cell.Row.ParentCollection != null && cell.Row.ParentCollection.GroupSource == null && addNew != AllowAddNew.No && addNew != AllowAddNew.Yes)
+					target = (cell.Row.ParentCollection.AddRow ?? cell.Row.ParentCollection.TemplateAddRow).Cells[columns[0]];
 				else if (action == UltraGridAction.NextCell || action == UltraGridAction.NextCellByTab)
 					target = column < lastColumn ? cell.Row.Cells[columns[column + 1]] : next == null ? null : next.Cells[columns[0]];
 				else if (action == UltraGridAction.PrevCell || action == UltraGridAction.PrevCellByTab)
@@ -333,8 +336,10 @@ namespace Infragistics.Win.UltraWinGrid
 
 		public DefaultableBoolean UseFlatMode { get; set; }
 		public TextRenderingMode TextRenderingMode { get; set; }
-		public IUIElementDrawFilter DrawFilter { get; set; }
-		/// <summary>Asked before and after the grid's header elements get their children (a caption text element).</summary>
+		/// <summary>Setting it repaints the grid, which asks the new filter.</summary>
+		public IUIElementDrawFilter DrawFilter { get { return this.drawFilter; } set { this.drawFilter = value; this.Invalidate(); } }
+		private IUIElementDrawFilter drawFilter;
+		/// <summary>Asked before and after the grid's header, group-by row and preview elements get their children (a caption's or a preview's text element, a group-by row's indicator and text).</summary>
 		public IUIElementCreationFilter CreationFilter { get; set; }
 		/// <summary>Setting it repaints the grid (its layout's background picture is set with it).</summary>
 		public AlphaBlendMode AlphaBlendMode
@@ -378,7 +383,7 @@ namespace Infragistics.Win.UltraWinGrid
 				if (this.activeCell != null && this.activeCell.Row != value)
 					this.ActiveCell = null;
 				this.activeRow = value;
-				this.Invalidate();
+				this.Redraw();
 				if (value == null)
 					return;
 				value.ExpandAncestors();
@@ -407,14 +412,16 @@ namespace Infragistics.Win.UltraWinGrid
 				this.ActiveRow = this.rows[position];
 		}
 
-		/// <summary>Follows the binding context's position of the data source (when the grid has a binding context).</summary>
+		/// <summary>Follows the binding context's position of the data source (when the grid has a binding context): the row at its position is active once bound.</summary>
 		private void BindCurrencyManager()
 		{
 			if (this.currencyManager != null)
 				this.currencyManager.PositionChanged -= this.OnCurrencyManagerPositionChanged;
 			this.currencyManager = this.dataSource != null && this.BindingContext != null ? this.BindingContext[this.dataSource, this.BoundMember] as CurrencyManager : null;
-			if (this.currencyManager != null)
-				this.currencyManager.PositionChanged += this.OnCurrencyManagerPositionChanged;
+			if (this.currencyManager == null)
+				return;
+			this.currencyManager.PositionChanged += this.OnCurrencyManagerPositionChanged;
+			this.OnCurrencyManagerPositionChanged(this.currencyManager, EventArgs.Empty);
 		}
 
 		/// <summary>Where the layout offers an add row, raises InitializeTemplateAddRow for the rows' template add row, a row of no list object (its cells keep what is set and go to the row a first edit adds).</summary>
@@ -581,7 +588,7 @@ namespace Infragistics.Win.UltraWinGrid
 				// The active row follows the active cell.
 				if (value != null)
 					this.ActiveRow = value.Row;
-				this.Invalidate();
+				this.Redraw();
 				if (value != null && this.AfterCellActivate != null)
 					this.AfterCellActivate(this, EventArgs.Empty);
 			}
@@ -1037,7 +1044,11 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			if (this.heldLines != null)
 				return this.heldLines;
-			List<object> lines = new List<object>();
+			// A grid of very many lines lays them out again only after something that changes them (UltraGrid.KeptLines.cs).
+			List<object> lines = this.KeptLines();
+			if (lines != null)
+				return this.ScrollToWholeLines(lines);
+			lines = new List<object>();
 			this.rowHeights.Clear();
 			this.lineHeight = this.LineHeight;
 			this.AddCaptionLine(lines);
@@ -1045,7 +1056,6 @@ namespace Infragistics.Win.UltraWinGrid
 			this.AddAddNewBoxLines(lines);
 			AddLines(this.rows, lines);
 			this.LayOutLines(lines);
-			this.scrollOffset = Math.Max(0, Math.Min(this.scrollOffset, this.LinesHeight - this.RowsAreaHeight));
 			// The top lines stay in view while the rows scroll under them (where they leave room for the rows).
 			this.fixedLineCount = 0;
 			while (this.fixedLineCount < lines.Count && this.StaysInView(lines[this.fixedLineCount]))
@@ -1055,6 +1065,14 @@ namespace Infragistics.Win.UltraWinGrid
 				this.fixedLineCount = 0;
 				this.fixedBottomStart = lines.Count;
 			}
+			this.KeepLines(lines);
+			return this.ScrollToWholeLines(lines);
+		}
+
+		/// <summary>Keeps the scroll offset within the lines, at a whole line; gives the lines (held while a press or a paint is handled).</summary>
+		private List<object> ScrollToWholeLines(List<object> lines)
+		{
+			this.scrollOffset = Math.Max(0, Math.Min(this.scrollOffset, this.LinesHeight - this.RowsAreaHeight));
 			// The scrolled lines start whole under those that stay in view: an offset that would cut a line moves on to the next line's top.
 			int top = Array.BinarySearch(this.spaceTops, this.scrollOffset + this.FixedTopHeight);
 			if (top < 0 && ~top < lines.Count)
@@ -1150,7 +1168,7 @@ namespace Infragistics.Win.UltraWinGrid
 					this.rowHeights[row] = height;
 				lines.Add(row);
 				AddAutoPreviewLine(row, lines);
-				if (row.Expanded && this.displayLayout.ViewStyle != ViewStyle.SingleBand)
+				if (row.Expanded && (row.IsGroupByRow || this.displayLayout.ViewStyle != ViewStyle.SingleBand))
 					foreach (RowsCollection childRows in row.ChildRowsCollections)
 						if (this.AddChildBandLine(row, childRows, lines))
 							AddLines(childRows, lines);
@@ -1171,10 +1189,10 @@ namespace Infragistics.Win.UltraWinGrid
 			return wrap ? TextRenderer.MeasureText(header.Caption ?? string.Empty, this.Font, new Size(Math.Max(1, width - 6), 0), TextFormatFlags.WordBreak | TextFormatFlags.NoPrefix).Height / this.Font.Height : 1;
 		}
 
-		/// <summary>The caption as a turned header shows it: its characters one under another where its text flows vertically.</summary>
+		/// <summary>The caption (a band's key where it has none) as a turned header shows it: its characters one under another where its text flows vertically.</summary>
 		private static string TurnedCaption(HeaderBase header)
 		{
-			string caption = header.Caption ?? string.Empty;
+			string caption = ShownCaption(header) ?? string.Empty;
 			return header.TextOrientationResolved.FlowDirection == TextFlowDirection.Vertical ? string.Join("\n", caption.ToCharArray()) : caption;
 		}
 
@@ -1212,6 +1230,10 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			int maxLines = row.Band.Override.RowSizingAutoMaxLines > 0 ? row.Band.Override.RowSizingAutoMaxLines : this.displayLayout.Override.RowSizingAutoMaxLines;
 			int height = Math.Max(this.LineHeight, Math.Max(this.displayLayout.Override.DefaultRowHeight, row.Band.Override.MinRowHeight > 0 ? row.Band.Override.MinRowHeight : this.displayLayout.Override.MinRowHeight));
+			// A row is high enough for a line of its cell appearance's font.
+			using (Font cellFont = this.CellFontOf(row.Band))
+				if (cellFont != null)
+					height = Math.Max(height, cellFont.Height + 6);
 			foreach (KeyValuePair<UltraGridColumn, Rectangle> cell in multiLine)
 			{
 				int text = TextRenderer.MeasureText(row.Cells[cell.Key].Text, this.Font, new Size(Math.Max(1, cell.Value.Width - 6), 0), TextFormatFlags.WordBreak | TextFormatFlags.NoPrefix | TextFormatFlags.NoPadding).Height;
@@ -1230,6 +1252,12 @@ namespace Infragistics.Win.UltraWinGrid
 					height = Math.Max(height, sample != null ? container.GetRenderingHeight(sample.Cells[column].Value, sample.Cells[column].Text) : container.RenderingControl.Height);
 				}
 			return height + 2 * (this.CellSpacingOf(row.Band) + this.CellPaddingOf(row.Band));
+		}
+
+		/// <summary>The font of the band's, else the layout's cell appearance's font data (null: the grid's font).</summary>
+		private Font CellFontOf(UltraGridBand band)
+		{
+			return new[] { band.Override.CellAppearance, this.displayLayout.Override.CellAppearance }.Select(a => a == null ? null : AppearancePainting.CreateFont(this.Font, a.FontData)).FirstOrDefault(f => f != null);
 		}
 
 		/// <summary>The space between each of the band's cells' borders and their text: the band's, else the layout's CellPadding.</summary>
@@ -1332,7 +1360,8 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			List<KeyValuePair<UltraGridRow, List<KeyValuePair<UltraGridColumn, Rectangle>>>> shown = new List<KeyValuePair<UltraGridRow, List<KeyValuePair<UltraGridColumn, Rectangle>>>>();
 			List<object> lines = this.GetLines();
-			for (int i = 0; i < lines.Count; i++)
+			// The scrolled lines out of view are passed over (NextLineInView).
+			for (int i = 0; i < lines.Count; i = this.NextLineInView(lines, i + 1))
 			{
 				int y = this.LineTop(i);
 				UltraGridRow row = lines[i] as UltraGridRow;
@@ -1505,6 +1534,13 @@ namespace Infragistics.Win.UltraWinGrid
 					e.Graphics.SetClip(new Rectangle(0, this.FixedTopHeight, this.ClientSize.Width, Math.Max(0, (this.FixedBottomHeight > 0 ? this.RowsAreaHeight - this.FixedBottomHeight : this.ClientSize.Height) - this.FixedTopHeight)), System.Drawing.Drawing2D.CombineMode.Intersect);
 				if (i == this.fixedBottomStart && this.FixedBottomHeight > 0)
 					e.Graphics.Clip = clip;
+				// The scrolled lines out of view are passed over (a million rows aren't walked at each paint).
+				int next = this.NextLineInView(lines, i);
+				if (next > i)
+				{
+					i = next - 1;
+					continue;
+				}
 				if (lines[i] is UltraGridCardArea)
 				{
 					this.DrawCardArea(e.Graphics, lines, i);
@@ -1544,11 +1580,11 @@ namespace Infragistics.Win.UltraWinGrid
 				if (row != null && row.ListObject == null)
 					using (Brush tint = new SolidBrush(filterRow ? (filterBack.IsEmpty ? SystemColors.Info : filterBack) : SystemColors.ControlLight))
 						e.Graphics.FillRectangle(tint, this.RowIndent(band), y, this.ClientSize.Width, this.lineHeights[i]);
-				// A row appearance that takes its alpha level fills the row at that level (under its cells).
-				Color rowAlphaBack = row != null && row.ListObject != null ? this.AlphaLevelBackColor(band, o => o.RowAppearance, SystemColors.Window) : Color.Empty;
+				// The band's or the layout's row appearance fills the row under its cells (to its last column) in its back colour (at its alpha level where it takes one).
+				Color rowAlphaBack = row != null && row.ListObject != null ? this.OverrideBackColor(band, o => o.RowAppearance, SystemColors.Window) : Color.Empty;
 				if (!rowAlphaBack.IsEmpty)
 					using (Brush fill = new SolidBrush(rowAlphaBack))
-						e.Graphics.FillRectangle(fill, this.RowIndent(band), y, this.RowsAreaWidth, HeaderLineCount(lines, i) * this.lineHeights[i]);
+						e.Graphics.FillRectangle(fill, this.RowIndent(band), y, this.GetCellBounds(band, y).Select(c => c.Value.Right).DefaultIfEmpty(this.RowsAreaWidth).Max() - this.RowIndent(band), HeaderLineCount(lines, i) * this.lineHeights[i]);
 				// An empty filter row shows the layout's prompt.
 				if (filterRow && this.DrawFilterRowPrompt(e.Graphics, row, y, flags))
 					continue;
@@ -1563,6 +1599,8 @@ namespace Infragistics.Win.UltraWinGrid
 				// The last fixed column ends in the fixed cell separator.
 				UltraGridColumn lastFixed = this.displayLayout.Override.FixedCellSeparatorColor.IsEmpty ? null
 					: band.Columns.Cast<UltraGridColumn>().Where(c => !c.Hidden && this.IsFixedColumn(c)).OrderBy(c => c.Header.VisiblePosition).LastOrDefault();
+				// The cells' text is in the band's or the layout's cell appearance font.
+				Font cellFont = captionRows == null ? this.CellFontOf(band) : null;
 				// A column scrolled out of sight has no width and draws nothing.
 				foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(band, y).Where(b => b.Value.Width > 0))
 				{
@@ -1583,7 +1621,7 @@ namespace Infragistics.Win.UltraWinGrid
 						if (headerBack.IsEmpty)
 							headerBack = SystemColors.Control;
 						// A header appearance that takes its alpha level lets a background picture show through its back colour.
-						Color headerAlphaBack = headerSelected ? Color.Empty : this.AlphaLevelBackColor(band, o => o.HeaderAppearance, headerBack);
+						Color headerAlphaBack = headerSelected ? Color.Empty : this.OverrideBackColor(band, o => o.HeaderAppearance, headerBack);
 						if (!headerAlphaBack.IsEmpty)
 							headerBack = Color.FromArgb(headerAlphaBack.A, headerBack);
 						Color headerFore = headerSelected ? SystemColors.HighlightText : headerColor(a => a.ForeColor);
@@ -1615,20 +1653,33 @@ namespace Infragistics.Win.UltraWinGrid
 							else
 								textBounds.X = headerCheck.Value.Right + 3;
 						}
+						// A draw filter may draw on the header, in place of its sort indicator's element (BeforeDrawForeground) and of its caption's text element where it returns true for that.
+						HeaderUIElement headerElement = new HeaderUIElement(this.displayLayout.UIElement, bounds.Key.Header) { Rect = cellBounds };
 						if (bounds.Key.SortIndicator == SortIndicator.Ascending || bounds.Key.SortIndicator == SortIndicator.Descending)
 						{
 							int middle = cellBounds.Y + cellBounds.Height / 2;
 							Point[] triangle = bounds.Key.SortIndicator == SortIndicator.Ascending
 								? new[] { new Point(right - 10, middle + 3), new Point(right - 2, middle + 3), new Point(right - 6, middle - 3) }
 								: new[] { new Point(right - 10, middle - 3), new Point(right - 2, middle - 3), new Point(right - 6, middle + 3) };
-							e.Graphics.FillPolygon(SystemBrushes.ControlDarkDark, triangle);
+							if (!this.FilterDraws(e.Graphics, new SortIndicatorUIElement(headerElement, bounds.Key) { Rect = new Rectangle(right - 12, middle - 6, 12, 12) }, DrawPhase.BeforeDrawForeground))
+								e.Graphics.FillPolygon(SystemBrushes.ControlDarkDark, triangle);
 							right -= 12;
+						}
+						// Elements a creation filter added to the header (a check box) are drawn, the caption where the filter moved its text element.
+						UIElement createdHeader = this.CreatedElement(typeof(HeaderUIElement), bounds.Key.Header);
+						if (createdHeader != null)
+						{
+							System.Drawing.Drawing2D.GraphicsState unclipped = e.Graphics.Save();
+							e.Graphics.IntersectClip(cellBounds);
+							this.DrawCreatedElements(e.Graphics, createdHeader);
+							e.Graphics.Restore(unclipped);
+							UIElement caption = createdHeader.GetDescendant(typeof(TextUIElement));
+							if (caption != null && caption.Rect.X > textBounds.X)
+								textBounds.X = caption.Rect.X;
 						}
 						textBounds.Width = Math.Max(0, right - textBounds.X);
 						// The header's font data (bold ...) comes the same way as its colours.
 						Font headerFont = new[] { bounds.Key.Header.Appearance, band.Override.HeaderAppearance, this.displayLayout.Override.HeaderAppearance }.Select(a => a == null ? null : AppearancePainting.CreateFont(this.Font, a.FontData)).FirstOrDefault(f => f != null);
-						// A draw filter may draw on the header, and in place of its caption's text element where it returns true for that.
-						HeaderUIElement headerElement = new HeaderUIElement(this.displayLayout.UIElement, bounds.Key.Header) { Rect = cellBounds };
 						this.FilterDraws(e.Graphics, headerElement, DrawPhase.BeforeDrawImageBackground);
 						bool filtered = this.FilterDraws(e.Graphics, new TextUIElement(headerElement, bounds.Key.Header.Caption) { Rect = textBounds }, DrawPhase.BeforeDrawImageBackground);
 						if (!filtered && !TextOrientationInfo.Horizontal.Equals(bounds.Key.Header.TextOrientationResolved))
@@ -1654,25 +1705,24 @@ namespace Infragistics.Win.UltraWinGrid
 					bool highlighted = rowActive || this.selected.Cells.Contains(cell);
 					// The column's value-based appearance for the cell's back and text colours (a highlighted cell takes neither).
 					Appearance valueAppearance = highlighted ? null : ValueBasedAppearance(cell);
-					Color cellBack = highlighted ? Color.Empty : this.CellBackColor(cell, valueAppearance);
+					// The cell's own appearance's BackColorAlpha and ForegroundAlpha fade its back colour and text (blinking, pulsing).
+					Color cellBack = CellAlphaColor(cell, a => a.BackColorAlpha, highlighted ? (rowActive ? highlightBack : SystemColors.Highlight) : this.CellBackColor(cell, valueAppearance));
 					if (!cellBack.IsEmpty)
 						using (Brush back = new SolidBrush(cellBack))
-							e.Graphics.FillRectangle(back, cellBounds);
-					if (highlighted)
-						using (Brush back = new SolidBrush(rowActive ? highlightBack : SystemColors.Highlight))
 							e.Graphics.FillRectangle(back, cellBounds);
 					if (spacing > 0)
 						e.Graphics.DrawRectangle(SystemPens.ControlDark, cellBounds.X, cellBounds.Y, cellBounds.Width - 1, cellBounds.Height - 1);
 					if (lastFixed == bounds.Key)
 						using (Pen separator = new Pen(this.displayLayout.Override.FixedCellSeparatorColor, 2))
 							e.Graphics.DrawLine(separator, cellBounds.Right - 1, cellBounds.Y, cellBounds.Right - 1, cellBounds.Bottom);
-					if (cell == this.activeCell)
+					// A draw filter that draws the active cell's focus (BeforeDrawFocus) stands in for the dotted rectangle.
+					if (cell == this.activeCell && !this.FilterDraws(e.Graphics, new CellUIElement(new RowUIElement(this.displayLayout.UIElement, row), cell) { Rect = cellBounds }, DrawPhase.BeforeDrawFocus))
 						ControlPaint.DrawFocusRectangle(e.Graphics, Rectangle.Inflate(cellBounds, -1, -1));
 					// An option set column's cells show the set's items.
 					Infragistics.Win.UltraWinEditors.UltraOptionSet optionSet = filterRow ? null : OptionSetOf(bounds.Key);
 					if (optionSet != null)
 					{
-						this.DrawOptionSet(e.Graphics, optionSet, cellBounds, cell.Value, highlighted ? (rowActive ? highlightFore : SystemColors.HighlightText) : this.ForeColor);
+						this.DrawOptionSet(e.Graphics, optionSet, cellBounds, this.WholeCellBounds(bounds.Key, cellBounds), cell.Value, highlighted ? (rowActive ? highlightFore : SystemColors.HighlightText) : this.ForeColor);
 						continue;
 					}
 					if (!filterRow && bounds.Key.Style != ColumnStyle.Button && cell.EditorResolved is CheckEditor)
@@ -1738,13 +1788,14 @@ namespace Infragistics.Win.UltraWinGrid
 						textBounds.X += this.GlyphSize + 3;
 						textBounds.Width -= this.GlyphSize + 3;
 					}
-					// The text in the fore colour of the cell's, else its value-based, else the column's cell appearance, else the row's (grey on the add row and rows a filter leaves out).
+					// The text in the fore colour of the cell's, else its row's cell appearance, else its value-based, else the column's cell appearance, else the row's, else the band's or the layout's cell or row appearance (grey on the add row and rows a filter leaves out).
 					Color fore = cell.HasAppearance && !cell.Appearance.ForeColor.IsEmpty ? cell.Appearance.ForeColor
+						: row.HasCellAppearance && !row.CellAppearance.ForeColor.IsEmpty ? row.CellAppearance.ForeColor
 						: valueAppearance != null && !valueAppearance.ForeColor.IsEmpty ? valueAppearance.ForeColor
 						: bounds.Key.HasCellAppearance && !bounds.Key.CellAppearance.ForeColor.IsEmpty ? bounds.Key.CellAppearance.ForeColor
 						: !this.FixedCellColor(bounds.Key, a => a.ForeColor).IsEmpty ? this.FixedCellColor(bounds.Key, a => a.ForeColor) : this.RowColor(row, false);
 					if (fore.IsEmpty)
-						fore = this.ForeColor;
+						fore = this.OverrideForeColor(band);
 					Color errorFore = cell.HasAppearance && !cell.Appearance.ForeColor.IsEmpty ? Color.Empty : this.DataErrorColor(cell, false);
 					if (!errorFore.IsEmpty)
 						fore = errorFore;
@@ -1760,10 +1811,12 @@ namespace Infragistics.Win.UltraWinGrid
 					HAlign align = new[] { cell.HasAppearance ? cell.Appearance : null, bounds.Key.HasCellAppearance ? bounds.Key.CellAppearance : null, band.Override.CellAppearance, this.displayLayout.Override.CellAppearance }
 						.Select(a => a == null ? HAlign.Default : a.TextHAlign).FirstOrDefault(a => a != HAlign.Default);
 					TextFormatFlags alignFlags = align == HAlign.Right ? TextFormatFlags.Right : align == HAlign.Center ? TextFormatFlags.HorizontalCenter : TextFormatFlags.Left;
-					TextRenderer.DrawText(e.Graphics, cell.Text, this.Font, textBounds, highlighted ? (rowActive ? highlightFore : SystemColors.HighlightText) : fore, (cellBounds.Height > this.LineHeight && bounds.Key.CellMultiLineResolved == DefaultableBoolean.True ? (flags & ~TextFormatFlags.SingleLine) | TextFormatFlags.WordBreak : flags) | alignFlags);
+					TextRenderer.DrawText(e.Graphics, cell.Text, cellFont ?? this.Font, textBounds, CellAlphaColor(cell, a => a.ForegroundAlpha, this.FilteredCellTextColor(e.Graphics, cell, textBounds, highlighted ? (rowActive ? highlightFore : SystemColors.HighlightText) : fore)), (cellBounds.Height > this.LineHeight && bounds.Key.CellMultiLineResolved == DefaultableBoolean.True ? (flags & ~TextFormatFlags.SingleLine) | TextFormatFlags.WordBreak : flags) | alignFlags);
 					if (inError)
 						DrawDataErrorMark(e.Graphics, cellBounds);
 				}
+				if (cellFont != null)
+					cellFont.Dispose();
 				if (row != null)
 					e.Graphics.DrawLine(SystemPens.ControlLight, this.RowIndent(band), y + headerLines * this.lineHeights[i] - 1, this.ClientSize.Width, y + headerLines * this.lineHeights[i] - 1);
 			}
@@ -1797,7 +1850,8 @@ namespace Infragistics.Win.UltraWinGrid
 				text = o.NoRowsInDataSourceMessageText;
 				appearance = o.NoRowsInDataSourceMessageAppearance;
 			}
-			else if (this.rows.Cast<UltraGridRow>().All(r => r.HiddenResolved))
+			// By index: the rows' enumerator lists every row (a million) before it gives the first.
+			else if (Enumerable.Range(0, this.rows.Count).All(i => this.rows[i].HiddenResolved))
 			{
 				enabled = o.NoVisibleRowsMessageEnabled;
 				text = o.NoVisibleRowsMessageText;
@@ -2012,7 +2066,7 @@ namespace Infragistics.Win.UltraWinGrid
 						at++;
 					clicked.Select(at, 0);
 				}
-				this.Invalidate();
+				this.Redraw();
 			}
 			else if (e.Button == MouseButtons.Left)
 				this.OnHeaderMouseDown(e.Location);
@@ -2027,7 +2081,7 @@ namespace Infragistics.Win.UltraWinGrid
 				return;
 			this.scrollOffset -= Math.Sign(e.Delta) * 3 * this.LineHeight;
 			this.GetLines();
-			this.Invalidate();
+			this.Redraw();
 		}
 
 		protected override void OnResize(EventArgs e)
@@ -2566,8 +2620,10 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Tab moves to the next (Shift+Tab the previous) cell and edits it; a check box cell only becomes active (Space ticks it, Tab goes on).</summary>
 		private void TabToCell(bool back)
 		{
-			this.PerformAction(back ? UltraGridAction.PrevCellByTab : UltraGridAction.NextCellByTab);
-			if (this.activeCell != null && !(this.activeCell.EditorResolved is CheckEditor))
+			// Past the last cell (the first one, going back) Tab leaves the grid for the form's next control.
+			if (!this.PerformAction(back ? UltraGridAction.PrevCellByTab : UltraGridAction.NextCellByTab) && this.FindForm() != null)
+				this.FindForm().SelectNextControl(this, !back, true, true, true);
+			else if (this.activeCell != null && !(this.activeCell.EditorResolved is CheckEditor))
 				this.BeginCellEdit(this.activeCell, null);
 			this.Invalidate();
 		}
@@ -2748,6 +2804,9 @@ namespace Infragistics.Win.UltraWinGrid
 			this.ListVersion++;
 			if (this.InitializeRow != null)
 				this.InitializeRow(this, new InitializeRowEventArgs(row, false));
+			// The add row becomes the new row: its active cell goes over to the new row's cell without being deactivated.
+			if (this.activeCell != null && this.activeCell.Row == templateRow)
+				this.activeCell = row.Cells[this.activeCell.Column];
 			rows.ResetTemplateAddRow();
 			this.InitializeTemplateRow(rows);
 			this.ActiveRow = row;
@@ -2769,7 +2828,7 @@ namespace Infragistics.Win.UltraWinGrid
 			return FilterComparisionOperator.Equals;
 		}
 
-		/// <summary>Sets the column's filter (the band's, or that of the given rows where they are filtered apart) to one condition (none for a null operand; more, or-ed, for orOperands) after BeforeRowFilterChanged, which can cancel, then raises AfterRowFilterChanged; rows the filters leave out are hidden, or shown in the filter appearances (PaintFilteredCell).</summary>
+		/// <summary>Sets the column's filter (the band's, or that of the given rows where they are filtered apart) to one condition (none for a null operand; the operand itself where it is a FilterCondition, its conditions where a ColumnFilter; more, or-ed, for orOperands) after BeforeRowFilterChanged, which can cancel, then raises AfterRowFilterChanged; rows the filters leave out are hidden, or shown in the filter appearances (PaintFilteredCell).</summary>
 		internal void ApplyColumnFilter(UltraGridColumn column, FilterComparisionOperator op, object operand, RowsCollection rows = null, IEnumerable<object> orOperands = null)
 		{
 			BeforeRowFilterChangedEventArgs before = new BeforeRowFilterChangedEventArgs();
@@ -2780,8 +2839,11 @@ namespace Infragistics.Win.UltraWinGrid
 			ColumnFilter filter = (rows == null ? column.Band.ColumnFilters : this.ColumnFiltersOf(rows))[column];
 			filter.PendingOperandText = null;
 			filter.FilterConditions.Clear();
-			if (operand != null)
-				filter.FilterConditions.Add(new FilterCondition(column, op, operand));
+			ColumnFilter picked = operand as ColumnFilter;
+			if (picked != null)
+				filter.LogicalOperator = picked.LogicalOperator;
+			foreach (FilterCondition condition in picked != null ? picked.FilterConditions.Cast<FilterCondition>() : operand is FilterCondition ? new[] { (FilterCondition)operand } : operand != null ? new[] { new FilterCondition(column, op, operand) } : new FilterCondition[0])
+				filter.FilterConditions.Add(condition);
 			// Further operands (values checked in a filter menu) are conditions any one of which passes a row.
 			if (orOperands != null)
 			{
@@ -2796,7 +2858,7 @@ namespace Infragistics.Win.UltraWinGrid
 			this.Invalidate();
 		}
 
-		/// <summary>A header's filter button drops down "(All)", "(Blanks)", "(NonBlanks)" and the column's distinct values in the band's rows (in the header's own rows where they are filtered apart), as BeforeRowFilterDropDownPopulate leaves them; picking one filters on it.</summary>
+		/// <summary>A header's filter button drops down "(All)", "(Custom)", "(Blanks)", "(NonBlanks)" and the column's distinct values in the band's rows (in the header's own rows where they are filtered apart), as BeforeRowFilterDropDownPopulate leaves them; picking one filters on it.</summary>
 		private void ShowFilterDropDown(UltraGridColumn column, Rectangle header)
 		{
 			int lineY;
@@ -2804,9 +2866,10 @@ namespace Infragistics.Win.UltraWinGrid
 			if (this.ShowFilterProviderMenu(column, header, scope))
 				return;
 			bool apart = scope != null && this.ColumnFiltersOf(scope) != column.Band.ColumnFilters;
-			// The list (All), (Blanks), (NonBlanks) and the values in order goes to BeforeRowFilterDropDownPopulate, whose handler can change it.
+			// The list (All), (Custom), (Blanks), (NonBlanks) and the values in order goes to BeforeRowFilterDropDownPopulate, whose handler can change it.
 			ValueList list = new ValueList();
 			ValueListItem all = list.ValueListItems.Add(null, "(All)");
+			ValueListItem custom = list.ValueListItems.Add(DBNull.Value, "(Custom)");
 			ValueListItem blanks = list.ValueListItems.Add(DBNull.Value, "(Blanks)");
 			ValueListItem nonBlanks = list.ValueListItems.Add(DBNull.Value, "(NonBlanks)");
 			Dictionary<string, object> values = new Dictionary<string, object>(StringComparer.CurrentCultureIgnoreCase);
@@ -2841,7 +2904,10 @@ namespace Infragistics.Win.UltraWinGrid
 				if (picked == null)
 					return;
 				menu.Close();
-				this.ApplyColumnFilter(column, picked == nonBlanks ? FilterComparisionOperator.NotEquals : FilterComparisionOperator.Equals, picked == all ? null : picked.DataValue, scope);
+				if (picked == custom)
+					this.ShowCustomFilterDialog(column, scope);
+				else
+					this.ApplyColumnFilter(column, picked == nonBlanks ? FilterComparisionOperator.NotEquals : FilterComparisionOperator.Equals, picked == all ? null : picked.DataValue, scope);
 			};
 			box.Click += pick;
 			box.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter) pick(s, e); };
@@ -2920,7 +2986,8 @@ namespace Infragistics.Win.UltraWinGrid
 					this.ActiveCell = row.Cells[column];
 			}
 			this.ActiveRow = row;
-			this.SelectRowOnClick(row);
+			// A key's Ctrl (Ctrl+Home, Ctrl+End) moves, and doesn't add to the selection as a Ctrl+click does.
+			this.SelectRowOnClick(row, Control.ModifierKeys & ~Keys.Control);
 			this.ScrollRowIntoView(row);
 		}
 
@@ -2971,7 +3038,7 @@ namespace Infragistics.Win.UltraWinGrid
 				this.scrollOffset = this.lineTops[index] - this.FixedTopHeight;
 			else if (this.LineTop(end) + this.lineHeights[end] > this.RowsAreaHeight - this.FixedBottomHeight)
 				this.scrollOffset = this.lineTops[end] + this.lineHeights[end] - this.RowsAreaHeight + this.FixedBottomHeight;
-			this.Invalidate();
+			this.Redraw();
 		}
 
 		private bool ActiveCellIsCheckBox

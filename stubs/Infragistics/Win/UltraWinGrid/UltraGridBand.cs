@@ -162,7 +162,9 @@ namespace Infragistics.Win.UltraWinGrid
 		private GroupsCollection groups;
 		public RowLayoutStyle RowLayoutStyle { get; set; }
 		public SummariesCollection Summaries { get; } = new SummariesCollection();
-		public bool AutoPreviewEnabled { get; set; }
+		/// <summary>Setting it redraws the grid (with or without the preview lines).</summary>
+		public bool AutoPreviewEnabled { get { return this.autoPreviewEnabled; } set { this.autoPreviewEnabled = value; this.InvalidateGrid(); } }
+		private bool autoPreviewEnabled;
 		public string AutoPreviewField { get; set; }
 
 		/// <summary>The band's setting, else the layout's; OncePerRowIsland when neither sets one.</summary>

@@ -9,9 +9,19 @@ namespace Infragistics.Win.UltraWinGrid
 		public FilterOperatorLocation FilterOperatorLocation { get; set; }
 		public FilterOperatorDropDownItems FilterOperatorDropDownItems { get; set; }
 		public FilterOperatorDefaultValue FilterOperatorDefaultValue { get; set; }
-		public MergedCellStyle MergedCellStyle { get; set; }
-		public MergedCellContentArea MergedCellContentArea { get; set; }
-		public MergedCellEvaluationType MergedCellEvaluationType { get; set; }
+		/// <summary>The merge settings redraw the grid when set.</summary>
+		public MergedCellStyle MergedCellStyle { get { return this.mergedCellStyle; } set { this.mergedCellStyle = value; this.InvalidateGrid(); } }
+		private MergedCellStyle mergedCellStyle;
+		public MergedCellContentArea MergedCellContentArea { get { return this.mergedCellContentArea; } set { this.mergedCellContentArea = value; this.InvalidateGrid(); } }
+		private MergedCellContentArea mergedCellContentArea;
+		public MergedCellEvaluationType MergedCellEvaluationType { get { return this.mergedCellEvaluationType; } set { this.mergedCellEvaluationType = value; this.InvalidateGrid(); } }
+		private MergedCellEvaluationType mergedCellEvaluationType;
+
+		private void InvalidateGrid()
+		{
+			if (this.Band != null)
+				this.Band.InvalidateGrid();
+		}
 		public Appearance MergedCellAppearance { get; set; } = new Appearance();
 		public DefaultableBoolean AllowRowFiltering { get; set; }
 		private readonly ColumnHeader header = new ColumnHeader();

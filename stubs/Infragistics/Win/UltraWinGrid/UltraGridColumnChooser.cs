@@ -10,7 +10,7 @@ namespace Infragistics.Win.UltraWinGrid
 	/// <summary>
 	/// A checked list of the columns of the current band of the source grid (the first band when none is set): checked shows
 	/// the column, unchecked hides it. Columns excluded from the chooser are left out; a column's chooser caption is shown when
-	/// it has one. Style HiddenColumnsOnly lists only the hidden columns. The list fills again when the source grid lays out
+	/// it has one. Style HiddenColumnsOnly lists only the hidden columns (the default style lists them all). The list fills again when the source grid lays out
 	/// its bound columns, and a check redraws the grid at once.
 	/// </summary>
 	public class UltraGridColumnChooser : System.Windows.Forms.UserControl, ISupportInitialize
@@ -19,7 +19,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private readonly List<UltraGridColumn> columns = new List<UltraGridColumn>();
 		private UltraGrid sourceGrid;
 		private UltraGridBand currentBand;
-		private ColumnChooserStyle style;
+		private ColumnChooserStyle style = ColumnChooserStyle.AllColumnsAndChildBandsWithCheckBoxes;
 		private bool filling;
 
 		public UltraGridColumnChooser()

@@ -178,7 +178,7 @@ namespace Infragistics.Win.UltraWinGrid
 			return value.GetType().FullName + ":" + Convert.ToString(value, CultureInfo.InvariantCulture);
 		}
 
-		/// <summary>What a cell sorts by in a group-by column: its group's coarse value (a date's day, month or year, the first characters), so the next sort column orders the rows inside the group.</summary>
+		/// <summary>What a cell sorts by in a group-by column: its group's coarse value (a date's day, month or year, the first characters), so the next sort column orders the rows inside the group (then the full value, inside a first characters' group: RowsCollection.SortedList).</summary>
 		internal static object SortValue(GroupByMode mode, UltraGridCell cell)
 		{
 			object value = cell.Value;

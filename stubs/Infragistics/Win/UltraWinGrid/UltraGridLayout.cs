@@ -254,7 +254,7 @@ namespace Infragistics.Win.UltraWinGrid
 			return DrawUtility.CalculateBorderWidths(borderStyle).Left;
 		}
 
-		/// <summary>Writes the layout's settings to the stream as XML: the auto-fit style, the row connector style, the override's cell padding, cell spacing, row sizing, cell click action and row and header appearances, the add-new box's state and appearance and, per band, its add button caption and each column's width, hidden state and position and the band's column filters.</summary>
+		/// <summary>Writes the layout's settings to the stream as XML: the auto-fit style, the row connector style, the override's cell padding, cell spacing, row sizing, cell click action and row and header appearances, the add-new box's state and appearance and, per band, its add button caption and each column's width (-1 while unset), hidden state and position and the band's column filters.</summary>
 		public void Save(System.IO.Stream stream)
 		{
 			System.Xml.Linq.XElement root = new System.Xml.Linq.XElement("Layout", new System.Xml.Linq.XAttribute("AutoFitStyle", this.AutoFitStyle),
@@ -268,7 +268,7 @@ namespace Infragistics.Win.UltraWinGrid
 					new System.Xml.Linq.XAttribute("CardView", band.CardView), new System.Xml.Linq.XAttribute("CardStyle", band.CardSettings.Style), new System.Xml.Linq.XAttribute("AddButtonCaption", band.AddButtonCaption ?? string.Empty));
 				foreach (UltraGridColumn column in band.Columns)
 					bandElement.Add(new System.Xml.Linq.XElement("Column", new System.Xml.Linq.XAttribute("Key", column.Key),
-						new System.Xml.Linq.XAttribute("Width", column.Width), new System.Xml.Linq.XAttribute("Hidden", column.Hidden),
+						new System.Xml.Linq.XAttribute("Width", column.WidthSet ? column.Width : -1), new System.Xml.Linq.XAttribute("Hidden", column.Hidden),
 						new System.Xml.Linq.XAttribute("VisiblePosition", column.Header.VisiblePosition)));
 				SaveColumnFilters(band, bandElement);
 				root.Add(bandElement);
@@ -338,7 +338,10 @@ namespace Infragistics.Win.UltraWinGrid
 						foreach (UltraGridColumn column in band.Columns)
 							if (column.Key == (string)columnElement.Attribute("Key"))
 							{
-								column.Width = (int)columnElement.Attribute("Width");
+								if ((int)columnElement.Attribute("Width") < 0)
+									column.ResetWidth();
+								else
+									column.Width = (int)columnElement.Attribute("Width");
 								column.Hidden = (bool)columnElement.Attribute("Hidden");
 								column.Header.SetVisiblePosition((int)columnElement.Attribute("VisiblePosition"));
 							}
@@ -438,7 +441,8 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 		public Appearance NoDataSourceMessageAppearance { get; set; } = new Appearance();
 		public DefaultableBoolean NoDataSourceMessageEnabled { get; set; }
-		public string NoDataSourceMessageText { get; set; }
+		public string NoDataSourceMessageText { get { return this.noDataSourceMessageText; } set { this.noDataSourceMessageText = value; if (this.Grid != null) this.Grid.Invalidate(); } }
+		private string noDataSourceMessageText;
 		public AddNewBox AddNewBox { get { return this.addNewBox ?? (this.addNewBox = new AddNewBox { Layout = this }); } }
 		private AddNewBox addNewBox;
 		public ColScrollRegionsCollection ColScrollRegions { get { return this.colScrollRegions ?? (this.colScrollRegions = new ColScrollRegionsCollection(this.Grid != null ? this.Grid.ActiveColScrollRegion : new ColScrollRegion())); } }

@@ -48,8 +48,10 @@ namespace Infragistics.Win.UltraWinGrid
 		public Appearance FixedRowAppearance { get; set; } = new Appearance();
 		public Appearance FixedRowCellAppearance { get; set; } = new Appearance();
 		public Appearance FixedRowSelectorAppearance { get; set; } = new Appearance();
-		public MergedCellStyle MergedCellStyle { get; set; }
-		public MergedCellContentArea MergedCellContentArea { get; set; }
+		public MergedCellStyle MergedCellStyle { get { return this.mergedCellStyle; } set { this.mergedCellStyle = value; this.Repaint(); } }
+		private MergedCellStyle mergedCellStyle;
+		public MergedCellContentArea MergedCellContentArea { get { return this.mergedCellContentArea; } set { this.mergedCellContentArea = value; this.Repaint(); } }
+		private MergedCellContentArea mergedCellContentArea;
 		public Appearance MergedCellAppearance { get; set; } = new Appearance();
 		public Appearance FixedHeaderAppearance { get; set; } = new Appearance();
 		public Appearance FixedCellAppearance { get; set; } = new Appearance();
@@ -97,7 +99,22 @@ namespace Infragistics.Win.UltraWinGrid
 			set { if (this.headerCheckBoxSynchronization != value) { this.headerCheckBoxSynchronization = value; this.NotifyChanged(PropertyIds.HeaderCheckBoxSynchronization); } }
 		}
 
-		/// <summary>The layout's grid redraws with a changed filter setting.</summary>
+		public UltraGridOverride()
+		{
+			this.RowAppearance = new Appearance();
+			this.CellAppearance = new Appearance();
+			this.HeaderAppearance = new Appearance();
+		}
+
+		/// <summary>The row, cell and header appearances draw the grid again as their colours change (as a property grid sets them).</summary>
+		private Appearance Watched(Appearance appearance)
+		{
+			if (appearance != null)
+				appearance.Changed += (sender, e) => this.Repaint();
+			return appearance;
+		}
+
+		/// <summary>The layout's grid redraws with a changed setting.</summary>
 		private void Repaint()
 		{
 			if (this.Layout != null && this.Layout.Grid != null)
@@ -126,7 +143,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public UIElementBorderStyle BorderStyleCell { get; set; }
 		public UIElementBorderStyle BorderStyleRow { get; set; }
 		public Appearance CardAreaAppearance { get; set; } = new Appearance();
-		public Appearance CellAppearance { get; set; } = new Appearance();
+		public Appearance CellAppearance { get { return this.cellAppearance; } set { this.cellAppearance = this.Watched(value); } }
+		private Appearance cellAppearance;
 		public Appearance SummaryValueAppearance { get; set; } = new Appearance();
 		public CellClickAction CellClickAction { get { return this.cellClickAction; } set { this.cellClickAction = value; this.Repaint(); } }
 		private CellClickAction cellClickAction;
@@ -136,7 +154,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public int CellSpacing { get { return this.cellSpacing; } set { this.cellSpacing = value; this.Repaint(); } }
 		private int cellSpacing;
 		public Appearance GroupByRowAppearance { get; set; } = new Appearance();
-		public Appearance HeaderAppearance { get; set; } = new Appearance();
+		public Appearance HeaderAppearance { get { return this.headerAppearance; } set { this.headerAppearance = this.Watched(value); } }
+		private Appearance headerAppearance;
 		public AllowHeaderEditing AllowEditingBandHeaders { get; set; }
 		public AllowHeaderEditing AllowEditingColumnHeaders { get; set; }
 		public AllowHeaderEditing AllowEditingGroupHeaders { get; set; }
@@ -144,7 +163,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public SortDirection InitialSortDirection { get; set; }
 		public HeaderStyle HeaderStyle { get { return this.headerStyle; } set { this.headerStyle = value; this.Repaint(); } }
 		private HeaderStyle headerStyle;
-		public Appearance RowAppearance { get; set; } = new Appearance();
+		public Appearance RowAppearance { get { return this.rowAppearance; } set { this.rowAppearance = this.Watched(value); } }
+		private Appearance rowAppearance;
 		/// <summary>Made on first use (also again after being set to null, which resets it).</summary>
 		public Appearance RowAlternateAppearance
 		{
@@ -160,7 +180,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public Appearance TemplateAddRowAppearance { get; set; } = new Appearance();
 		public Appearance AddRowCellAppearance { get; set; } = new Appearance();
 		public Appearance SelectedCellAppearance { get; set; } = new Appearance();
-		public ShowExpansionIndicator ExpansionIndicator { get; set; }
+		public ShowExpansionIndicator ExpansionIndicator { get { return this.expansionIndicator; } set { this.expansionIndicator = value; this.Repaint(); } }
+		private ShowExpansionIndicator expansionIndicator;
 		public DefaultableBoolean AllowDelete { get; set; }
 		public DefaultableBoolean ActiveAppearancesEnabled { get; set; }
 		public DefaultableBoolean SelectedAppearancesEnabled { get; set; }
@@ -179,7 +200,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public HeaderPlacement HeaderPlacement { get; set; }
 		public AllowColSizing AllowColSizing { get; set; }
 		public AllowColMoving AllowColMoving { get; set; }
-		public SupportDataErrorInfo SupportDataErrorInfo { get; set; }
+		public SupportDataErrorInfo SupportDataErrorInfo { get { return this.supportDataErrorInfo; } set { this.supportDataErrorInfo = value; this.Repaint(); } }
+		private SupportDataErrorInfo supportDataErrorInfo;
 		public int DefaultRowHeight { get; set; }
 		public Appearance RowSelectorHeaderAppearance { get; set; } = new Appearance();
 		/// <summary>Setting it redraws the header over the row selectors.</summary>
@@ -250,9 +272,11 @@ namespace Infragistics.Win.UltraWinGrid
 		public int SpecialRowSeparatorHeight { get { return this.specialRowSeparatorHeight; } set { this.specialRowSeparatorHeight = value; this.Repaint(); } }
 		private int specialRowSeparatorHeight = -1;
 		public DefaultableBoolean NoVisibleRowsMessageEnabled { get; set; }
-		public string NoVisibleRowsMessageText { get; set; }
+		public string NoVisibleRowsMessageText { get { return this.noVisibleRowsMessageText; } set { this.noVisibleRowsMessageText = value; this.Repaint(); } }
+		private string noVisibleRowsMessageText;
 		public DefaultableBoolean NoRowsInDataSourceMessageEnabled { get; set; }
-		public string NoRowsInDataSourceMessageText { get; set; }
+		public string NoRowsInDataSourceMessageText { get { return this.noRowsInDataSourceMessageText; } set { this.noRowsInDataSourceMessageText = value; this.Repaint(); } }
+		private string noRowsInDataSourceMessageText;
 		public RowLayoutSizing AllowRowLayoutCellSizing { get; set; }
 		public RowLayoutSizing AllowRowLayoutLabelSizing { get; set; }
 		public void ResetHeaderPlacement()

@@ -49,7 +49,7 @@ namespace Infragistics.Win.UltraWinLiveTileView
 
 		internal Internal.TileFrameManager FrameManager
 		{
-			get { return this.frameManager ?? (this.frameManager = new Internal.TileFrameManager()); }
+			get { return this.frameManager ?? (this.frameManager = new Internal.TileFrameManager(this)); }
 		}
 
 		public Appearance Appearance { get; set; }
@@ -267,7 +267,7 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			return items;
 		}
 
-		/// <summary>The content a live tile shows: the first frame of its size's frames, else of the first of the large, wide and medium frames that has content.</summary>
+		/// <summary>The content a live tile shows: the shown frame of its size's frames, else the first frame of the first of the large, wide and medium frames that has content.</summary>
 		private static LiveTileContentBase GetTileContent(TileBase tile)
 		{
 			LiveTile liveTile = tile as LiveTile;
@@ -276,7 +276,7 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			LiveTileView view = liveTile.DefaultView;
 			foreach (IFramesCollection frames in new IFramesCollection[] { view.CurrentFrames, view.LargeFrames, view.WideFrames, view.MediumFrames })
 			{
-				LiveTileContentBase content = frames != null ? frames.GetContent(0) : null;
+				LiveTileContentBase content = frames != null ? frames.GetContent(frames == view.CurrentFrames ? view.CurrentFrameIndex : 0) : null;
 				if (content != null && (content.Elements.Count > 0 || content.GetTemplateTexts().Count > 0))
 					return content;
 			}
@@ -591,6 +591,19 @@ namespace Infragistics.Win.UltraWinLiveTileView
 		{
 			base.OnResize(e);
 			this.Invalidate();
+		}
+
+		/// <summary>The live tiles' frames turn while the control is on screen.</summary>
+		protected override void OnHandleCreated(EventArgs e)
+		{
+			base.OnHandleCreated(e);
+			this.FrameManager.Start();
+		}
+
+		protected override void OnHandleDestroyed(EventArgs e)
+		{
+			this.FrameManager.Stop();
+			base.OnHandleDestroyed(e);
 		}
 	}
 }

@@ -9,7 +9,7 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	/// <summary>
 	/// Each row of the bound list becomes an appointment of the calendar (its member fields giving the subject, times,
-	/// owner ...), raising AppointmentDataInitialized; a row without valid times raises AppointmentDataError. The
+	/// owner ...), raising AppointmentDataInitialized; a row without valid times raises AppointmentDataError (what its handler mends on the appointment goes back to the row). The
 	/// appointments are made again when the binding, a member or the list changes (a series keeps its recurrence). The
 	/// other way round, an appointment added to the calendar adds a row (the list's AddNew), one removed removes its row,
 	/// and a change of a bound appointment's subject, description, times, all-day flag, owner or recurrence goes to its
@@ -21,6 +21,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		private IBindingList listWatched;
 		/// <summary>Set while the binding writes to the list (its own changes make no appointments again) or makes the appointments.</summary>
 		private bool writing, binding;
+		/// <summary>Set while the list tells of a change.</summary>
+		private bool listChanging;
 		private string subjectMember, descriptionMember, startDateTimeMember, endDateTimeMember, allDayEventMember, ownerKeyMember;
 
 		public Control BindingContextControl { get; set; }
@@ -77,8 +79,17 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		private void OnListChanged(object sender, ListChangedEventArgs e)
 		{
-			if (!this.writing)
+			if (this.writing)
+				return;
+			this.listChanging = true;
+			try
+			{
 				this.Bind();
+			}
+			finally
+			{
+				this.listChanging = false;
+			}
 		}
 
 		/// <summary>Writes the value (DBNull for none in a data row) to the member field of the bound appointment's row.</summary>
@@ -229,7 +240,29 @@ namespace Infragistics.Win.UltraWinSchedule
 					appointment.BindingListIndex = i;
 					appointment.BindingListObject = row;
 					if (!(start is DateTime) || !(end is DateTime) || (DateTime)end < (DateTime)start)
+					{
+						string subject = appointment.Subject;
+						DateTime startTime = appointment.StartDateTime, endTime = appointment.EndDateTime;
 						calendar.OnAppointmentDataError(new AppointmentDataErrorEventArgs(appointment, "The row at " + i + " has no valid start and end times."));
+						// What the handler fixed on the appointment goes to its row, so that failed data is not left in the list; while
+						// the list tells of a change (it takes no other then), once that is over.
+						Action fix = () =>
+						{
+							bool was = this.binding;
+							this.binding = false;
+							if (appointment.Subject != subject)
+								this.WriteValue(appointment, this.subjectMember, appointment.Subject);
+							if (appointment.StartDateTime != startTime)
+								this.WriteValue(appointment, this.startDateTimeMember, appointment.StartDateTime);
+							if (appointment.EndDateTime != endTime)
+								this.WriteValue(appointment, this.endDateTimeMember, appointment.EndDateTime);
+							this.binding = was;
+						};
+						if (this.listChanging && System.Threading.SynchronizationContext.Current != null)
+							System.Threading.SynchronizationContext.Current.Post(state => { if (this.bound.Contains(appointment)) fix(); }, null);
+						else
+							fix();
+					}
 					calendar.OnAppointmentDataInitialized(new AppointmentDataInitializedEventArgs(appointment));
 					calendar.Appointments.Add(appointment);
 					this.bound.Add(appointment);

@@ -3,12 +3,13 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public class Task
 	{
-		private readonly TaskDependenciesCollection dependencies = new TaskDependenciesCollection();
+		private readonly TaskDependenciesCollection dependencies;
 		private readonly TasksCollection tasks;
 		private readonly TaskResourcesCollection resources;
 
 		public Task()
 		{
+			this.dependencies = new TaskDependenciesCollection(this);
 			this.tasks = new TasksCollection(null, this);
 			this.resources = new TaskResourcesCollection(this);
 		}
@@ -56,16 +57,22 @@ namespace Infragistics.Win.UltraWinSchedule
 			{
 				foreach (TaskDependency dependency in successor.Dependencies)
 				{
-					if (dependency.Predecessor != this)
-						continue;
-					TaskDependencyType type = dependency.DependencyType;
-					System.DateTime earliest = type == TaskDependencyType.FinishToStart ? this.EndDateTime : type == TaskDependencyType.StartToStart ? this.StartDateTime
-						: (type == TaskDependencyType.FinishToFinish ? this.EndDateTime : this.StartDateTime) - successor.Duration;
-					if (successor.StartDateTime < earliest)
-						successor.StartDateTime = earliest;
+					if (dependency.Predecessor == this)
+						successor.Follow(dependency);
 				}
 				this.MoveSuccessors(successor.Tasks);
 			}
+		}
+
+		/// <summary>Moves the task to the earliest start that its dependency on its predecessor allows, where it starts sooner.</summary>
+		internal void Follow(TaskDependency dependency)
+		{
+			Task predecessor = dependency.Predecessor;
+			TaskDependencyType type = dependency.DependencyType;
+			System.DateTime earliest = type == TaskDependencyType.FinishToStart ? predecessor.EndDateTime : type == TaskDependencyType.StartToStart ? predecessor.StartDateTime
+				: (type == TaskDependencyType.FinishToFinish ? predecessor.EndDateTime : predecessor.StartDateTime) - this.Duration;
+			if (this.StartDateTime < earliest)
+				this.StartDateTime = earliest;
 		}
 		public bool Milestone { get; set; }
 		public TaskConstraint Constraint { get; set; }

@@ -8,6 +8,13 @@ namespace Infragistics.Win.UltraWinSchedule
 	public class TaskDependenciesCollection : IEnumerable<TaskDependency>
 	{
 		private readonly List<TaskDependency> dependencies = new List<TaskDependency>();
+		private readonly Task task;
+
+		/// <summary>The dependencies of the task (the successor).</summary>
+		internal TaskDependenciesCollection(Task task)
+		{
+			this.task = task;
+		}
 
 		public int Count
 		{
@@ -20,6 +27,8 @@ namespace Infragistics.Win.UltraWinSchedule
 				throw new ArgumentNullException("predecessor");
 			TaskDependency dependency = new TaskDependency(predecessor, dependencyType);
 			this.dependencies.Add(dependency);
+			// The task moves to where the new dependency allows it to start.
+			this.task.Follow(dependency);
 			return dependency;
 		}
 

@@ -14,11 +14,17 @@ namespace Infragistics.Win.UltraWinSchedule
 			// Until a Format is set the date shows as a short date.
 			this.CustomFormat = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern;
 			Infragistics.Win.UltraWinEditors.UltraDateTimeEditor.ShowCalendarDays(this);
-			Control calendar = this.DropDownCalendar;
+			MonthCalendar calendar = this.DropDownCalendar;
 			if (calendar != null)
 			{
 				calendar.Paint += this.PaintDateButtons;
 				calendar.MouseDown += this.ClickDateButton;
+				// A day picked in the drop-down fills an empty control, also where it is the date the picker still holds.
+				calendar.DateSelected += delegate(object sender, DateRangeEventArgs e)
+				{
+					if (this.isNull)
+						this.Value = e.Start;
+				};
 			}
 		}
 

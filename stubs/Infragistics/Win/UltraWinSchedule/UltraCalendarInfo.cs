@@ -235,6 +235,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>Raised before the appointment dialog opens; a handler that cancels shows its own dialog.</summary>
 		public event DisplayAppointmentDialogEventHandler BeforeDisplayAppointmentDialog;
 
+		/// <summary>Whether appointments may recur (false by default): the appointment dialog offers Recurrence only then.</summary>
 		public bool AllowRecurringAppointments { get; set; }
 
 		/// <summary>How many activities (appointments, notes) the user may select; the stand-in only keeps it.</summary>
@@ -295,6 +296,14 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.OnViewChanged();
 		}
 
+		/// <summary>Whether the date holds an appointment (or an occurrence), a holiday or a note.</summary>
+		internal bool HasActivity(System.DateTime date)
+		{
+			return this.GetShownAppointments(date, date.AddDays(1)).Exists(appointment => appointment.StartDateTime < date.AddDays(1) && appointment.EndDateTime > date)
+				|| System.Linq.Enumerable.Any(this.Holidays, holiday => holiday.StartDate.Date <= date && date <= holiday.EndDate.Date)
+				|| System.Linq.Enumerable.Any(this.Notes, note => note.Date.Date == date);
+		}
+
 		/// <summary>The appointments the views show from start to end: each appointment, a recurring one by its occurrences instead.</summary>
 		internal System.Collections.Generic.List<Appointment> GetShownAppointments(System.DateTime start, System.DateTime end)
 		{
@@ -309,10 +318,10 @@ namespace Infragistics.Win.UltraWinSchedule
 			return shown;
 		}
 
-		/// <summary>Shows a new appointment for the times as DisplayAppointmentDialog(appointment) does (saving it adds it).</summary>
+		/// <summary>Shows a new appointment for the times as DisplayAppointmentDialog(appointment) does (saving it adds it); it is an all-day event only where AllowAllDayEvents.</summary>
 		public void DisplayAppointmentDialog(System.DateTime startDateTime, System.DateTime endDateTime, bool allDayEvent)
 		{
-			Appointment appointment = new Appointment(startDateTime, endDateTime) { AllDayEvent = allDayEvent };
+			Appointment appointment = new Appointment(startDateTime, endDateTime) { AllDayEvent = allDayEvent && this.AllowAllDayEvents };
 			this.DisplayAppointmentDialog(appointment);
 		}
 
@@ -405,7 +414,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		/// <summary>Raises BeforeDisplayAppointmentDialog; unless a handler cancels, shows the appointment in a modal dialog
-		/// (the stand-in's: its subject as title; subject, start, end and description to edit; Save and Close, Cancel, Recurrence).
+		/// (the stand-in's: its subject as title; subject, start, end and description to edit; Save and Close, Cancel, and Recurrence where AllowRecurringAppointments).
 		/// Save and Close validates the appointment (ValidateAppointment), shows the message left in the event, then saves
 		/// (a new appointment is added to Appointments) or drops the edits as SaveChanges says, and closes the dialog as CloseDialog says.</summary>
 		public void DisplayAppointmentDialog(Appointment appointment)
@@ -457,6 +466,7 @@ namespace Infragistics.Win.UltraWinSchedule
 				show();
 				// An occurrence opened alone has no recurrence of its own.
 				recurrence.Enabled = appointment.RecurringAppointmentRoot == null;
+				recurrence.Visible = this.AllowRecurringAppointments;
 				// A locked appointment can't be changed: it opens read-only.
 				if (appointment.Locked)
 					foreach (System.Windows.Forms.Control field in new System.Windows.Forms.Control[] { subject, start, end, description, save, recurrence })
@@ -531,11 +541,13 @@ namespace Infragistics.Win.UltraWinSchedule
 				this.ValidateAppointment(this, e);
 		}
 
-		/// <summary>When the calendar's day begins, measured from midnight (negative: on the day before).</summary>
-		public System.TimeSpan LogicalDayOffset { get; set; }
+		private System.TimeSpan logicalDayOffset, logicalDayDuration = System.TimeSpan.FromDays(1);
 
-		/// <summary>How long the calendar's day lasts.</summary>
-		public System.TimeSpan LogicalDayDuration { get; set; } = System.TimeSpan.FromDays(1);
+		/// <summary>When the calendar's day begins, measured from midnight (negative: on the day before); the views show the new day.</summary>
+		public System.TimeSpan LogicalDayOffset { get { return this.logicalDayOffset; } set { this.logicalDayOffset = value; this.OnViewChanged(); } }
+
+		/// <summary>How long the calendar's day lasts; the views show the new day.</summary>
+		public System.TimeSpan LogicalDayDuration { get { return this.logicalDayDuration; } set { this.logicalDayDuration = value; this.OnViewChanged(); } }
 
 		public UltraCalendarInfo(System.ComponentModel.IContainer container) : this()
 		{

@@ -211,7 +211,12 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>Scrolls the slots, where the one holding the time is out of view, so that it shows: at the top when scrollToTop is set, else at the nearer edge.</summary>
 		public void EnsureTimeSlotVisible(System.DateTime time, bool scrollToTop)
 		{
-			int index = (int)(time.TimeOfDay.TotalMinutes / (int)this.timeSlotInterval), top = this.TopSlotIndex;
+			System.TimeSpan fromDayStart = time.TimeOfDay - this.TimeSlots.Offset;
+			if (fromDayStart < System.TimeSpan.Zero)
+				fromDayStart += System.TimeSpan.FromDays(1);
+			else if (fromDayStart >= System.TimeSpan.FromDays(1))
+				fromDayStart -= System.TimeSpan.FromDays(1);
+			int index = (int)(fromDayStart.TotalMinutes / (int)this.timeSlotInterval), top = this.TopSlotIndex;
 			if (index >= this.TimeSlots.Count || (index >= top && index < top + this.ShownSlots))
 				return;
 			if (scrollToTop || index < top)
@@ -251,9 +256,21 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		private TimeSlotsCollection timeSlots;
 
+		/// <summary>The slots of the calendar's logical day (made again when the calendar's logical day changes).</summary>
 		public TimeSlotsCollection TimeSlots
 		{
-			get { return this.timeSlots ?? (this.timeSlots = new TimeSlotsCollection(this)); }
+			get
+			{
+				if (this.timeSlots != null && (this.timeSlots.Offset != this.CalendarInfo.LogicalDayOffset || this.timeSlots.Duration != this.CalendarInfo.LogicalDayDuration))
+					this.timeSlots = null;
+				return this.timeSlots ?? (this.timeSlots = new TimeSlotsCollection(this));
+			}
+		}
+
+		/// <summary>Where the slot begins, from its day's midnight (past a day for a logical day's slot after the next midnight, negative before it).</summary>
+		private System.TimeSpan SlotStart(int slot)
+		{
+			return this.TimeSlots[slot].FromMidnight;
 		}
 
 		/// <summary>The slot shown at the top (the stand-in keeps it).</summary>
@@ -512,16 +529,17 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.ScrollToSlot(this.TopSlotIndex - System.Math.Sign(e.Delta) * 3);
 		}
 
-		/// <summary>The index of the slot drawn at the top: the first visible slot's, else the one at 7:00.</summary>
+		/// <summary>The index of the slot drawn at the top: the first visible slot's, else the one at 7:00 (the first where that lies past the slots).</summary>
 		private int TopSlotIndex
 		{
 			get
 			{
 				int index = 0;
-				System.TimeSpan top = this.FirstVisibleTimeSlot != null ? this.FirstVisibleTimeSlot.StartTime.TimeOfDay : System.TimeSpan.FromHours(7);
-				while (index < this.TimeSlots.Count - 1 && this.TimeSlots[index].EndTime.TimeOfDay <= top && this.TimeSlots[index].EndTime.TimeOfDay != System.TimeSpan.Zero)
+				System.TimeSpan top = this.FirstVisibleTimeSlot != null ? this.FirstVisibleTimeSlot.FromMidnight : System.TimeSpan.FromHours(7);
+				while (index < this.TimeSlots.Count - 1 && this.TimeSlots[index].ToFromMidnight <= top)
 					index++;
-				return index;
+				// A top past the slots (another logical day's) shows them from the first.
+				return this.TimeSlots.Count > 0 && top >= this.TimeSlots[this.TimeSlots.Count - 1].ToFromMidnight ? 0 : index;
 			}
 		}
 
@@ -605,7 +623,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			int slot = this.TopSlotIndex + (point.Y - this.SlotsTop) / SlotHeight;
 			if (column >= columns || slot >= this.TimeSlots.Count)
 				return false;
-			time = days[column / owners.Count].Date.Add(this.TimeSlots[slot].StartTime.TimeOfDay);
+			time = days[column / owners.Count].Date.Add(this.SlotStart(slot));
 			owner = owners[column % owners.Count];
 			return true;
 		}
@@ -651,15 +669,17 @@ namespace Infragistics.Win.UltraWinSchedule
 			System.Collections.Generic.List<Owner> owners = this.ShownOwners();
 			int width = System.Math.Max(1, (this.SlotsRight - DescriptorWidth) / System.Math.Max(1, days.Count * owners.Count));
 			double slotMinutes = (int)this.timeSlotInterval;
-			double topMinutes = this.TimeSlots.Count == 0 ? 0 : this.TimeSlots[this.TopSlotIndex].StartTime.TimeOfDay.TotalMinutes;
+			double topMinutes = this.TimeSlots.Count == 0 ? 0 : this.SlotStart(this.TopSlotIndex).TotalMinutes;
 			int slotsTop = this.SlotsTop;
 			for (int column = 0; column < days.Count * owners.Count; column++)
 			{
 				System.DateTime day = days[column / owners.Count].Date;
+				// The day's slots run over its logical day.
+				System.DateTime dayStart = day.Add(this.TimeSlots.Offset), dayEnd = dayStart.Add(this.TimeSlots.Duration);
 				string key = owners[column % owners.Count].Key;
 				System.Collections.Generic.List<Appointment> shown = new System.Collections.Generic.List<Appointment>();
-				foreach (Appointment appointment in this.CalendarInfo.GetShownAppointments(day, day.AddDays(1)))
-					if (!appointment.AllDayEvent && (appointment.OwnerKey ?? string.Empty) == key && appointment.StartDateTime < day.AddDays(1) && appointment.EndDateTime > day)
+				foreach (Appointment appointment in this.CalendarInfo.GetShownAppointments(dayStart, dayEnd))
+					if (!appointment.AllDayEvent && (appointment.OwnerKey ?? string.Empty) == key && appointment.StartDateTime < dayEnd && appointment.EndDateTime > dayStart)
 						shown.Add(appointment);
 				shown.Sort((a, b) => a.StartDateTime.CompareTo(b.StartDateTime));
 				// Each appointment takes the first lane free at its start.
@@ -680,8 +700,8 @@ namespace Infragistics.Win.UltraWinSchedule
 				int laneWidth = System.Math.Max(1, (width - 8) / System.Math.Max(1, laneEnds.Count));
 				for (int i = 0; i < shown.Count; i++)
 				{
-					double from = (shown[i].StartDateTime < day ? 0 : (shown[i].StartDateTime - day).TotalMinutes) - topMinutes;
-					double to = (shown[i].EndDateTime > day.AddDays(1) ? 24 * 60 : (shown[i].EndDateTime - day).TotalMinutes) - topMinutes;
+					double from = ((shown[i].StartDateTime < dayStart ? dayStart : shown[i].StartDateTime) - day).TotalMinutes - topMinutes;
+					double to = ((shown[i].EndDateTime > dayEnd ? dayEnd : shown[i].EndDateTime) - day).TotalMinutes - topMinutes;
 					int top = slotsTop + (int)(from * SlotHeight / slotMinutes), bottom = slotsTop + (int)(to * SlotHeight / slotMinutes);
 					layout.Add(new System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>(shown[i],
 						new System.Drawing.Rectangle(DescriptorWidth + column * width + 6 + lanes[i] * laneWidth, top, laneWidth - 1, System.Math.Max(4, bottom - top))));
@@ -740,10 +760,15 @@ namespace Infragistics.Win.UltraWinSchedule
 				this.Invalidate();
 				return;
 			}
-			System.DateTime? time = e.Button == System.Windows.Forms.MouseButtons.Left ? this.SlotTimeFromPoint(e.Location) : null;
+			System.DateTime? time = null;
+			Owner owner = null;
+			if (e.Button == System.Windows.Forms.MouseButtons.Left)
+				this.ColumnFromPoint(e.Location, out time, out owner);
 			if (time != null)
 			{
 				this.dragging = true;
+				// The selection is the clicked owner's: it becomes the active owner.
+				this.ActiveOwner = owner;
 				this.SelectTimeSlots(time.Value, time.Value);
 				// Under touch metrics a drag (a swipe) scrolls the slots instead of selecting them.
 				if (Infragistics.Win.Touch.UltraTouchProvider.IsTouchEnabled(this))
@@ -884,8 +909,11 @@ namespace Infragistics.Win.UltraWinSchedule
 			{
 				VisibleDay day = days[column / owners.Count];
 				System.Drawing.Rectangle header = new System.Drawing.Rectangle(DescriptorWidth + column * width, 0, width, HeaderHeight);
+				// A selected day's heading is highlighted; another takes the look's DayHeaderAppearance (its fill and fore colour).
+				Appearance headerLook = day.Selected ? null : this.CalendarLook.DayHeaderAppearance;
 				if (day.Selected)
 					g.FillRectangle(System.Drawing.SystemBrushes.Highlight, header);
+				this.FillWith(g, header, headerLook);
 				string text = day.Date.ToString(string.IsNullOrEmpty(this.DayTextFormat) ? "d" : this.DayTextFormat);
 				if (owners.Count > 1)
 					text += " - " + owners[column % owners.Count];
@@ -898,7 +926,7 @@ namespace Infragistics.Win.UltraWinSchedule
 				if (this.FilterDraw(heading, g, DrawPhase.BeforeDrawElement, ref look))
 					continue;
 				this.FilterDraw(heading, g, DrawPhase.AfterDrawElement, ref look);
-				System.Windows.Forms.TextRenderer.DrawText(g, caption.Text, this.Font, header, look.ForeColor.IsEmpty ? this.ForeColor : look.ForeColor);
+				System.Windows.Forms.TextRenderer.DrawText(g, caption.Text, this.Font, header, !look.ForeColor.IsEmpty ? look.ForeColor : headerLook != null && !headerLook.ForeColor.IsEmpty ? headerLook.ForeColor : this.ForeColor);
 			}
 			int top = this.TopSlotIndex;
 			// The all-day events of each column, a line each from the scrolled line on, under the headers.
@@ -915,8 +943,11 @@ namespace Infragistics.Win.UltraWinSchedule
 				System.Drawing.Color fill = selected && this.CalendarLook.SelectedAppointmentAppearance.BackColor != System.Drawing.Color.Empty ? this.CalendarLook.SelectedAppointmentAppearance.BackColor : System.Drawing.Color.LightSteelBlue;
 				using (System.Drawing.SolidBrush brush = new System.Drawing.SolidBrush(fill))
 					g.FillRectangle(brush, box);
+				// An unselected all-day event takes the look's AllDayEventAppearance (its fill and fore colour) where set.
+				Appearance allDayLook = selected ? null : this.CalendarLook.AllDayEventAppearance;
+				this.FillWith(g, box, allDayLook);
 				g.DrawRectangle(selected ? System.Drawing.Pens.Black : System.Drawing.Pens.SteelBlue, box.X, box.Y, box.Width - 1, box.Height - 1);
-				System.Windows.Forms.TextRenderer.DrawText(g, shown.Key.Subject, this.Font, box, System.Drawing.Color.Black, System.Windows.Forms.TextFormatFlags.EndEllipsis | System.Windows.Forms.TextFormatFlags.VerticalCenter);
+				System.Windows.Forms.TextRenderer.DrawText(g, shown.Key.Subject, this.Font, box, allDayLook == null || allDayLook.ForeColor.IsEmpty ? System.Drawing.Color.Black : allDayLook.ForeColor, System.Windows.Forms.TextFormatFlags.EndEllipsis | System.Windows.Forms.TextFormatFlags.VerticalCenter);
 			}
 			g.Clip = clip;
 			if (buttons)
@@ -928,7 +959,7 @@ namespace Infragistics.Win.UltraWinSchedule
 				g.DrawLine(System.Drawing.SystemPens.ControlDark, 0, HeaderHeight + area - 1, this.ClientSize.Width, HeaderHeight + area - 1);
 			for (int slot = top, y = this.SlotsTop; slot < this.TimeSlots.Count && y < this.ClientSize.Height; slot++, y += SlotHeight)
 			{
-				System.TimeSpan start = this.TimeSlots[slot].StartTime.TimeOfDay;
+				System.TimeSpan start = this.SlotStart(slot);
 				if (this.additionalTimeZoneVisible)
 					System.Windows.Forms.TextRenderer.DrawText(g, System.DateTime.Today.Add(start).ToUniversalTime().ToShortTimeString(), this.Font, new System.Drawing.Rectangle(0, y, TimeColumnWidth, SlotHeight), this.ForeColor);
 				System.Windows.Forms.TextRenderer.DrawText(g, System.DateTime.Today.Add(start).ToShortTimeString(), this.Font, new System.Drawing.Rectangle(DescriptorWidth - TimeColumnWidth, y, TimeColumnWidth, SlotHeight), this.ForeColor);
@@ -936,7 +967,8 @@ namespace Infragistics.Win.UltraWinSchedule
 				{
 					System.Drawing.Rectangle cell = new System.Drawing.Rectangle(DescriptorWidth + column * width, y, width - 1, SlotHeight - 1);
 					System.DateTime time = days[column / owners.Count].Date.Add(start);
-					bool selected = this.selectionAnchor != null && time >= this.selectionStart && time < this.selectionEnd;
+					bool selected = this.selectionAnchor != null && time >= this.selectionStart && time < this.selectionEnd
+						&& (owners[column % owners.Count] == this.ActiveOwner || !owners.Contains(this.ActiveOwner));
 					// The slot's element (in its day's) is offered to the draw filter first; a back colour it sets fills the slot.
 					DayView.TimeSlotUIElement slotElement = new DayView.TimeSlotUIElement(new DayView.DayUIElement(this.UIElement, time), this.TimeSlots[slot]) { Rect = cell };
 					AppearanceData look = new AppearanceData();

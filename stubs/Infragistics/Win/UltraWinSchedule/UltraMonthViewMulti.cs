@@ -358,12 +358,16 @@ namespace Infragistics.Win.UltraWinSchedule
 				{
 					MonthViewMulti.DayUIElement day = element as MonthViewMulti.DayUIElement;
 					this.FillWith(g, text.Rect, element is MonthViewMulti.MonthUIElement ? calendarLook.MonthHeaderAppearance : element is MonthViewMulti.WeekUIElement ? calendarLook.WeekHeaderAppearance : null);
-					// A day takes the looks' day appearances, the general first (the trailing or today's over them); the last fore colour set draws its number.
+					// A day takes the looks' day appearances, the general first (the trailing or today's, then a day with activity's and the active day's over them); the last fore colour set draws its number.
 					System.Drawing.Color fore = System.Drawing.Color.Empty;
 					if (day != null)
 					{
 						System.Collections.Generic.List<AppearanceBase> dayAppearances = new System.Collections.Generic.List<AppearanceBase>(calendarLook.DayAppearances(day.Date, day.Day.Week));
 						dayAppearances.Add(day.IsTrailingDay ? calendarLook.TrailingDayAppearance : day.Date == System.DateTime.Today ? calendarLook.TodayAppearance : null);
+						if (!day.IsTrailingDay && this.CalendarInfo.HasActivity(day.Date))
+							dayAppearances.Add(calendarLook.DayWithActivityAppearance);
+						if (!day.IsTrailingDay && day.Day == this.CalendarInfo.ActiveDay)
+							dayAppearances.Add(calendarLook.ActiveDayAppearance);
 						foreach (AppearanceBase appearance in dayAppearances)
 							this.FillWith(g, day.Rect, appearance as Appearance);
 						fore = UltraCalendarLook.ForeColorOf(dayAppearances);

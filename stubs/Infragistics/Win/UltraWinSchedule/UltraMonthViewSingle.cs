@@ -3,7 +3,14 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public class UltraMonthViewSingle : UltraMonthViewSingleBase
 	{
-		public int VisibleWeeks { get; set; }
+		private int visibleWeeks;
+
+		/// <summary>How many weeks the view shows (0: six); a change draws the view again.</summary>
+		public int VisibleWeeks
+		{
+			get { return this.visibleWeeks; }
+			set { this.visibleWeeks = value; this.Invalidate(); }
+		}
 
 		/// <summary>Puts VisibleWeeks back to its default.</summary>
 		public void ResetVisibleWeeks()

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): the base of the month and week views, keeping their owner settings; drawn plainly as a grid of the weeks shown (six from the week of the first of the current month; one, the current week, for the week view) under a row of day-of-week headers, each day listing its holidays, appointments and notes.
+// Stand-in for the vendor control library (not its code): the base of the month and week views, keeping their owner settings; drawn plainly as a grid of the weeks shown (the month view's VisibleWeeks, six where it is not set, from the week of the first of the current month; one, the current week, for the week view) under a row of day-of-week headers, each day listing its holidays, appointments and notes; owners shown separately each get such a grid side by side.
 namespace Infragistics.Win.UltraWinSchedule
 {
 	public abstract class UltraMonthViewSingleBase : ControlWithActivityBase
@@ -114,7 +114,9 @@ namespace Infragistics.Win.UltraWinSchedule
 					return this.scrolledFirstDate.Value;
 				// The week (or month) of the anchor date (today, or the last active day that was out of view), from the calendar's first day of the week.
 				System.DateTime start = this is UltraWeekView ? this.anchorDate : new System.DateTime(this.anchorDate.Year, this.anchorDate.Month, 1);
-				return this.CalendarInfo.GetDateForFirstDayOfWeek(start);
+				System.DateTime first = this.CalendarInfo.GetDateForFirstDayOfWeek(start);
+				// Where the weeks shown from the month's first leave the anchor date out, its week is first.
+				return this.anchorDate < first.AddDays(7 * this.WeeksShown) ? first : this.CalendarInfo.GetDateForFirstDayOfWeek(this.anchorDate);
 			}
 		}
 
@@ -232,14 +234,56 @@ namespace Infragistics.Win.UltraWinSchedule
 			return this.GetAppointmentFromPoint(point.X, point.Y);
 		}
 
+		/// <summary>The weeks shown: a week view's one, a month view's VisibleWeeks (six where it is not set).</summary>
 		private int WeeksShown
 		{
-			get { return this is UltraWeekView ? 1 : 6; }
+			get { return this is UltraWeekView ? 1 : ((UltraMonthViewSingle)this).VisibleWeeks > 0 ? ((UltraMonthViewSingle)this).VisibleWeeks : 6; }
 		}
 
 		private System.Drawing.Size CellSize
 		{
-			get { return new System.Drawing.Size(System.Math.Max(1, (this.ClientSize.Width - this.WeekHeaderWidth) / 7), System.Math.Max(1, (this.ClientSize.Height - HeaderHeight) / this.WeeksShown)); }
+			get { return new System.Drawing.Size(System.Math.Max(1, (this.AreaWidth - this.WeekHeaderWidth) / 7), System.Math.Max(1, (this.ClientSize.Height - this.OwnerHeaderHeight - HeaderHeight) / this.WeeksShown)); }
+		}
+
+		/// <summary>The owners of the areas side by side: with OwnerDisplayStyle Separate, the active owner's alone where one is set, else
+		/// each visible owner has its own (at most MaximumOwnersInView where it is set); otherwise one area (null) holds all owners' activities.</summary>
+		private System.Collections.Generic.List<Owner> AreaOwners()
+		{
+			System.Collections.Generic.List<Owner> owners = new System.Collections.Generic.List<Owner>();
+			if (this.OwnerDisplayStyle == OwnerDisplayStyle.Separate)
+			{
+				if (this.ActiveOwner != null)
+					owners.Add(this.ActiveOwner);
+				else
+					owners.AddRange(this.CalendarInfo.VisibleOwners);
+			}
+			if (this.MaximumOwnersInView > 0 && owners.Count > this.MaximumOwnersInView)
+				owners.RemoveRange(this.MaximumOwnersInView, owners.Count - this.MaximumOwnersInView);
+			if (owners.Count == 0)
+				owners.Add(null);
+			return owners;
+		}
+
+		/// <summary>The owner of the area being drawn or last hit (null: all owners).</summary>
+		private Owner areaOwner;
+
+		private int AreaWidth
+		{
+			get { return System.Math.Max(1, this.ClientSize.Width / this.AreaOwners().Count); }
+		}
+
+		/// <summary>The height of the owner's header over each area (none for one area of all owners).</summary>
+		private int OwnerHeaderHeight
+		{
+			get { return this.AreaOwners()[0] != null && this.ShowOwnerHeaderResolved ? HeaderHeight : 0; }
+		}
+
+		/// <summary>The owner of the area at the point (null where the owners are not shown separately).</summary>
+		public override Owner OwnerFromPoint(System.Drawing.Point point)
+		{
+			int row, column;
+			this.HitCell(point.X, point.Y, out row, out column);
+			return this.areaOwner;
 		}
 
 		/// <summary>The text of the week's header, left of its days (null in this base: no week headers).</summary>
@@ -253,22 +297,27 @@ namespace Infragistics.Win.UltraWinSchedule
 			get { return this.WeekHeaderText(new Week(this.FirstShownDate)) == null ? 0 : Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 20); }
 		}
 
-		/// <summary>The row (-1 for the header row) and column at the point, or false outside the grid.</summary>
+		/// <summary>The row (-1 for the header row) and column at the point, or false outside the grid; the area's owner there is the one hit.</summary>
 		private bool HitCell(int x, int y, out int row, out int column)
 		{
 			System.Drawing.Size cell = this.CellSize;
+			System.Collections.Generic.List<Owner> owners = this.AreaOwners();
+			int area = System.Math.Max(0, System.Math.Min(owners.Count - 1, x / this.AreaWidth));
+			this.areaOwner = owners[area];
+			x -= area * this.AreaWidth;
+			y -= this.OwnerHeaderHeight;
 			column = x < this.WeekHeaderWidth ? -1 : (x - this.WeekHeaderWidth) / cell.Width;
 			row = y < HeaderHeight ? -1 : (y - HeaderHeight) / cell.Height;
 			return y >= 0 && column >= 0 && column < 7 && row < this.WeeksShown;
 		}
 
 		/// <summary>The activities of the date as they are listed in its cell: holidays, appointments, then notes;
-		/// with owners shown separately and an active owner set, only that owner's appointments and notes.</summary>
+		/// in an owner's area, only that owner's appointments and notes.</summary>
 		private System.Collections.Generic.List<object> GetActivities(System.DateTime date)
 		{
 			System.Collections.Generic.List<object> activities = new System.Collections.Generic.List<object>();
 			UltraCalendarInfo info = this.CalendarInfo;
-			Owner only = this.OwnerDisplayStyle == OwnerDisplayStyle.Separate ? this.ActiveOwner : null;
+			Owner only = this.areaOwner;
 			foreach (Holiday holiday in info.Holidays)
 				if (holiday.StartDate.Date <= date && date <= holiday.EndDate.Date)
 					activities.Add(holiday);
@@ -287,7 +336,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			int row, column;
 			if (!this.HitCell(x, y, out row, out column) || row < 0)
 				return null;
-			int line = (y - HeaderHeight - row * this.CellSize.Height) / LineHeight - 1;
+			int line = (y - this.OwnerHeaderHeight - HeaderHeight - row * this.CellSize.Height) / LineHeight - 1;
 			System.Collections.Generic.List<object> activities = this.GetActivities(this.FirstShownDate.AddDays(row * 7 + column));
 			return line >= 0 && line < activities.Count ? activities[line] : null;
 		}
@@ -326,11 +375,35 @@ namespace Infragistics.Win.UltraWinSchedule
 			return this.HitCell(x, y, out row, out column) && row < 0 ? new DayOfWeek(this.FirstShownDate.AddDays(column).DayOfWeek) : null;
 		}
 
+		/// <summary>Draws each owner's area (one for all where they are not shown separately), under its owner's header.</summary>
 		protected override void OnPaint(System.Windows.Forms.PaintEventArgs e)
 		{
 			base.OnPaint(e);
+			System.Collections.Generic.List<Owner> owners = this.AreaOwners();
+			int width = this.AreaWidth, ownerHeader = this.OwnerHeaderHeight;
+			for (int area = 0; area < owners.Count; area++)
+			{
+				this.areaOwner = owners[area];
+				System.Drawing.Drawing2D.GraphicsState state = e.Graphics.Save();
+				e.Graphics.SetClip(new System.Drawing.Rectangle(area * width, 0, width, this.ClientSize.Height));
+				e.Graphics.TranslateTransform(area * width, 0);
+				if (ownerHeader > 0)
+				{
+					System.Drawing.Rectangle header = new System.Drawing.Rectangle(0, 0, width, ownerHeader);
+					e.Graphics.FillRectangle(System.Drawing.SystemBrushes.Control, header);
+					e.Graphics.DrawRectangle(System.Drawing.SystemPens.ControlDark, 0, 0, width - 1, ownerHeader - 1);
+					System.Windows.Forms.TextRenderer.DrawText(e.Graphics, string.IsNullOrEmpty(this.areaOwner.Name) ? this.areaOwner.Key : this.areaOwner.Name, this.Font, header, this.ForeColor, System.Windows.Forms.TextFormatFlags.HorizontalCenter | System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.EndEllipsis);
+					e.Graphics.TranslateTransform(0, ownerHeader);
+				}
+				this.PaintArea(e.Graphics);
+				e.Graphics.Restore(state);
+			}
+		}
+
+		/// <summary>Draws the day-of-week headers and the weeks of the area of the owner being drawn, from its top left.</summary>
+		private void PaintArea(System.Drawing.Graphics g)
+		{
 			System.Drawing.Size cell = this.CellSize;
-			System.Drawing.Graphics g = e.Graphics;
 			System.Windows.Forms.TextFormatFlags flags = System.Windows.Forms.TextFormatFlags.Left | System.Windows.Forms.TextFormatFlags.SingleLine | System.Windows.Forms.TextFormatFlags.EndEllipsis;
 			UltraCalendarLook look = this.CalendarLook;
 			int left = this.WeekHeaderWidth;
@@ -376,11 +449,20 @@ namespace Infragistics.Win.UltraWinSchedule
 					AppearanceData dayLook = new AppearanceData(), numberLook = new AppearanceData();
 					if (this.FilterDraw(day, g, DrawPhase.BeforeDrawElement, ref dayLook))
 						continue;
-					// The looks' day appearances, the general first (today's over them), then the draw filter's colour; the last fore colour set draws the day number.
+					// The looks' day appearances, the general first (the alternate month's in the month view, then today's, a day with activity's and the active day's over them),
+					// then the draw filter's colour; the last fore colour set draws the day number.
 					DayLook dateLook = look.GetDayLook(date, true);
+					System.Collections.Generic.List<object> activities = this.GetActivities(date);
+					bool active = this.CalendarInfo.ActiveDay != null && this.CalendarInfo.ActiveDay.Date == date;
 					System.Collections.Generic.List<AppearanceBase> dayAppearances = new System.Collections.Generic.List<AppearanceBase>(look.DayAppearances(date, week));
+					if (this is UltraMonthViewSingle && date.Month % 2 == 0)
+						dayAppearances.Add(look.AlternateMonthDayAppearance);
 					if (date == System.DateTime.Today)
 						dayAppearances.Add(look.TodayAppearance);
+					if (activities.Count > 0)
+						dayAppearances.Add(look.DayWithActivityAppearance);
+					if (active)
+						dayAppearances.Add(look.ActiveDayAppearance);
 					foreach (AppearanceBase appearance in dayAppearances)
 						this.FillWith(g, bounds, appearance as Appearance);
 					dayAppearances.Add(look.DayHeaderAppearance);
@@ -393,12 +475,10 @@ namespace Infragistics.Win.UltraWinSchedule
 					this.FillWith(g, number.Rect, dateLook.HeaderAppearance);
 					this.FillLook(g, number.Rect, numberLook);
 					// The calendar's active day shows its date line highlighted.
-					bool active = this.CalendarInfo.ActiveDay != null && this.CalendarInfo.ActiveDay.Date == date;
 					if (active)
 						g.FillRectangle(System.Drawing.SystemBrushes.Highlight, bounds.X + 1, bounds.Y + 1, bounds.Width - 2, LineHeight - 1);
 					if (!numberDrawn)
 						System.Windows.Forms.TextRenderer.DrawText(g, date.ToString("d"), this.Font, new System.Drawing.Rectangle(bounds.X + 2, bounds.Y, bounds.Width - 4, LineHeight), active ? System.Drawing.SystemColors.HighlightText : !numberLook.ForeColor.IsEmpty ? numberLook.ForeColor : numberFore.IsEmpty ? this.ForeColor : numberFore, flags);
-					System.Collections.Generic.List<object> activities = this.GetActivities(date);
 					for (int i = 0; i < activities.Count; i++)
 					{
 						object activity = activities[i];

@@ -26,6 +26,22 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.Invalidate();
 		}
 
+		/// <summary>The calendar's active date the timeline last showed.</summary>
+		private System.DateTime? activeDate;
+
+		/// <summary>A new active day of the calendar is brought into view, at the time of day shown.</summary>
+		protected override void OnCalendarViewChanged()
+		{
+			System.DateTime? active = this.CalendarInfo.ActiveDay != null ? this.CalendarInfo.ActiveDay.Date : (System.DateTime?)null;
+			if (this.activeDate != null && active != null && active != this.activeDate)
+			{
+				this.origin = this.ColumnStart(active.Value.Add(this.FirstTime.TimeOfDay));
+				this.scroll.Value = 0;
+			}
+			this.activeDate = active;
+			base.OnCalendarViewChanged();
+		}
+
 		// The heights of a header band, an appointment's bar and the lowest row (half as high again under touch metrics).
 		private int BandHeight { get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 20); } }
 		private int BarHeight { get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 20); } }

@@ -1,8 +1,9 @@
 // Stand-in for the vendor control library (not its code): the spreadsheet control. It draws the first
 // worksheet's cells as a plain grid with column letters and row numbers, and redraws when a sort moves them;
-// the mouse wheel scrolls the rows.
+// the mouse wheel scrolls the rows, a horizontal bar the columns.
 using System;
 using System.Drawing;
+using System.Linq;
 using System.Windows.Forms;
 using Infragistics.Controls.Grids;
 using Infragistics.Documents.Excel;
@@ -30,11 +31,33 @@ namespace Infragistics.Win.UltraWinSpreadsheet
 
 		private const int HeaderHeight = 20, RowHeight = 20, RowHeaderWidth = 40, ColumnWidth = 80;
 		private int firstRow;
+		private readonly HScrollBar columnScrollBar = new HScrollBar { Dock = DockStyle.Bottom, Visible = false };
 
 		public UltraSpreadsheet()
 		{
 			this.SetStyle(ControlStyles.AllPaintingInWmPaint | ControlStyles.OptimizedDoubleBuffer | ControlStyles.ResizeRedraw | ControlStyles.UserPaint, true);
 			this.BackColor = SystemColors.Window;
+			this.columnScrollBar.ValueChanged += (sender, e) => this.Invalidate();
+			this.Controls.Add(this.columnScrollBar);
+		}
+
+		/// <summary>The horizontal bar shows where the sheet's used columns reach past the control's width; its value is the first column shown.</summary>
+		private void UpdateColumnScrollBar()
+		{
+			Worksheet sheet = this.Workbook.Worksheets.Count > 0 ? this.Workbook.Worksheets[0] : null;
+			int used = sheet == null ? 0 : sheet.Rows.SelectMany(row => row.Cells.Entries).Select(entry => entry.Key + 1).DefaultIfEmpty(0).Max();
+			int shown = Math.Max(1, (this.ClientSize.Width - RowHeaderWidth) / ColumnWidthOf(sheet));
+			this.columnScrollBar.Maximum = Math.Max(0, used - 1);
+			this.columnScrollBar.LargeChange = shown;
+			this.columnScrollBar.Visible = used > shown;
+			if (!this.columnScrollBar.Visible)
+				this.columnScrollBar.Value = 0;
+		}
+
+		protected override void OnResize(EventArgs e)
+		{
+			base.OnResize(e);
+			this.UpdateColumnScrollBar();
 		}
 
 		public Workbook Workbook
@@ -50,6 +73,7 @@ namespace Infragistics.Win.UltraWinSpreadsheet
 					Action sort = conditions.Changed;
 					conditions.Changed = () => { if (sort != null) sort(); this.Invalidate(); };
 				}
+				this.UpdateColumnScrollBar();
 				this.Invalidate();
 			}
 		}
@@ -79,7 +103,7 @@ namespace Infragistics.Win.UltraWinSpreadsheet
 			{
 				Rectangle header = new Rectangle(RowHeaderWidth + c * columnWidth, 0, columnWidth, HeaderHeight);
 				g.DrawRectangle(SystemPens.ControlDark, header);
-				TextRenderer.DrawText(g, WorksheetRegion.ColumnName(c), this.Font, header, SystemColors.ControlText);
+				TextRenderer.DrawText(g, WorksheetRegion.ColumnName(this.columnScrollBar.Value + c), this.Font, header, SystemColors.ControlText);
 			}
 			for (int y = HeaderHeight, rowIndex = this.firstRow; y < this.ClientSize.Height; rowIndex++)
 			{
@@ -92,7 +116,7 @@ namespace Infragistics.Win.UltraWinSpreadsheet
 				{
 					Rectangle cell = new Rectangle(RowHeaderWidth + c * columnWidth, y, columnWidth, rowHeight);
 					g.DrawRectangle(SystemPens.ControlLight, cell);
-					WorksheetCell worksheetCell = row == null ? null : row.Cells.GetIfCreated(c);
+					WorksheetCell worksheetCell = row == null ? null : row.Cells.GetIfCreated(this.columnScrollBar.Value + c);
 					if (worksheetCell == null)
 						continue;
 					object value = worksheetCell.Value;

@@ -169,7 +169,8 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 				if (this.GroupSetting(s => s.ShowTabListButton) == DefaultableBoolean.True)
 					this.listButton = new Rectangle(right -= ButtonSize + 1, buttonY, ButtonSize, ButtonSize);
 				DefaultableTabScrollButtons scroll = this.GroupSetting(s => s.ScrollButtons);
-				bool overflow = total > right - 2;
+				// The tabs stand 1 px apart from x = 2 to 2 px before the buttons (the scroll buttons too where they always show).
+				bool overflow = total + tabs.Count - 1 > right - 4 - (scroll == DefaultableTabScrollButtons.Always ? 2 * ButtonSize + 1 : 0);
 				if (scroll == DefaultableTabScrollButtons.Always || overflow && scroll != DefaultableTabScrollButtons.None)
 				{
 					this.nextButton = new Rectangle(right -= ButtonSize + 1, buttonY, ButtonSize, ButtonSize);

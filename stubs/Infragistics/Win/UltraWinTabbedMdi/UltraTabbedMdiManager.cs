@@ -512,7 +512,19 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			if (tab == null || form.IsDisposed || form.Disposing)
 				return;
 			if (form.Visible && tab.TabGroup == null)
+			{
 				this.DisplayTab(tab);
+				// Mono puts the form first among the client's children before its window is mapped, which leaves the window behind the
+				// others: it is raised once shown.
+				form.BeginInvoke((System.Action)(() =>
+				{
+					if (form.Visible && form == this.mdiParent.ActiveMdiChild)
+					{
+						form.SendToBack();
+						form.BringToFront();
+					}
+				}));
+			}
 			else if (!form.Visible && tab.TabGroup != null)
 				this.HideTab(tab);
 		}

@@ -100,9 +100,19 @@ namespace Infragistics.Win.UltraWinTree
 		/// <summary>Compares two nodes (UltraTreeNode) when the nodes are sorted (null: by their text).</summary>
 		public System.Collections.IComparer SortComparer { get; set; }
 		public UIElementBorderStyle BorderStyleNode { get; set; }
+		private DefaultableBoolean useEditor;
+		private ShowEditorButtons showEditorButtons;
 		/// <summary>Whether nodes show and edit their text through their Editor.</summary>
-		public DefaultableBoolean UseEditor { get; set; }
-		public ShowEditorButtons ShowEditorButtons { get; set; }
+		public DefaultableBoolean UseEditor
+		{
+			get { return this.useEditor; }
+			set { this.useEditor = value; OnSettingChanged(); }
+		}
+		public ShowEditorButtons ShowEditorButtons
+		{
+			get { return this.showEditorButtons; }
+			set { this.showEditorButtons = value; OnSettingChanged(); }
+		}
 		/// <summary>The editor of the nodes (null: plain text).</summary>
 		public EmbeddableEditorBase Editor { get; set; }
 		/// <summary>The control whose editor the nodes use (null: none).</summary>

@@ -9,7 +9,7 @@ using Infragistics.Win.UltraWinScrollBar;
 
 namespace Infragistics.Win.UltraWinTree
 {
-	public class UltraTree : Control, ISupportInitialize
+	public partial class UltraTree : Control, ISupportInitialize
 	{
 		private readonly TreeNodesCollection nodes;
 		private readonly SelectedNodesCollection selectedNodes = new SelectedNodesCollection();
@@ -933,17 +933,18 @@ namespace Infragistics.Win.UltraWinTree
 			return new Rectangle(left, bar.Y, length, bar.Height);
 		}
 
-		/// <summary>The root nodes and the children of expanded nodes, top to bottom; each one's Bounds is set to its line (its spacing, label and editor height).</summary>
+		/// <summary>The root nodes and the children of expanded nodes, top to bottom; each one's Bounds is set to its line (its spacing, label and editor height), below the column headers the view shows before it.</summary>
 		private List<UltraTreeNode> GetVisibleNodes()
 		{
 			List<UltraTreeNode> visible = new List<UltraTreeNode>();
 			AddVisibleNodes(this.nodes, visible);
 			int[] heights = new int[visible.Count];
 			int total = 0;
+			this.FindHeadedNodes(visible);
 			for (int i = 0; i < visible.Count; i++)
 			{
 				heights[i] = this.GetNodeSpacingBefore(visible[i]) + this.GetLabelHeight(visible[i]) + this.GetNodeSpacingAfter(visible[i]);
-				total += heights[i];
+				total += heights[i] + (this.headedNodes.Contains(visible[i]) ? this.NodeHeight : 0);
 			}
 			this.contentHeight = total;
 			this.scrollOffset = Math.Max(0, Math.Min(this.scrollOffset, total - this.ViewHeight));
@@ -952,6 +953,8 @@ namespace Infragistics.Win.UltraWinTree
 			int top = -this.scrollOffset;
 			for (int i = 0; i < visible.Count; i++)
 			{
+				if (this.headedNodes.Contains(visible[i]))
+					top += this.NodeHeight;
 				int indent = visible[i].Level * this.Indent - this.scrollOffsetX;
 				visible[i].Bounds = new Rectangle(indent, top, Math.Max(0, this.ClientSize.Width - indent), heights[i]);
 				top += heights[i];
@@ -969,12 +972,12 @@ namespace Infragistics.Win.UltraWinTree
 			return Math.Max(0, this.ResolveSetting(node, o => o.NodeSpacingAfter, 0));
 		}
 
-		/// <summary>The editor the node shows its text through: its resolved Editor while UseEditor resolves to True, else null.</summary>
+		/// <summary>The editor the node shows its text through: its resolved Editor (or its EditorControl's editor) while UseEditor resolves to True, else null.</summary>
 		internal EmbeddableEditorBase GetNodeEditor(UltraTreeNode node)
 		{
 			if (this.ResolveSetting(node, o => o.UseEditor, DefaultableBoolean.Default) != DefaultableBoolean.True)
 				return null;
-			return this.ResolveSetting<EmbeddableEditorBase>(node, o => o.Editor, null);
+			return this.ResolveSetting<EmbeddableEditorBase>(node, o => o.Editor ?? (o.EditorControl is IProvidesEmbeddableEditor ? ((IProvidesEmbeddableEditor)o.EditorControl).Editor : null), null);
 		}
 
 		/// <summary>The size an editor that draws its own element asks for the node, else empty.</summary>
@@ -1052,7 +1055,7 @@ namespace Infragistics.Win.UltraWinTree
 			return this.ViewStyle == ViewStyle.Default && columnSet != null && node.BandName != null && columnSet.Key == node.BandName && this.ColumnSettings.ColumnSets.Contains(columnSet) ? columnSet : null;
 		}
 
-		/// <summary>Whether the view shows the cells side by side without captions (the Outlook Express, Grid and cross-tab views).</summary>
+		/// <summary>Whether the view shows the cells side by side without captions (the Outlook Express, Grid and cross-tab views; the first two name the columns in headers, UltraTree.ColumnHeaders.cs).</summary>
 		private bool IsColumnView
 		{
 			get { return this.ViewStyle == ViewStyle.OutlookExpress || this.ViewStyle == ViewStyle.Grid || this.ViewStyle == ViewStyle.CrossTabView; }
@@ -1769,11 +1772,11 @@ namespace Infragistics.Win.UltraWinTree
 			return e.Cancel;
 		}
 
-		/// <summary>A node shows a check box (an option button for the OptionButton style) once a check state was set on it, or while its resolved NodeStyle is a check box or option button style.</summary>
+		/// <summary>A node shows a check box (an option button for the OptionButton style) once a check state was set on it, or while its resolved NodeStyle is a check box, synchronized or option button style.</summary>
 		private bool ShowsCheck(UltraTreeNode node)
 		{
 			NodeStyle style = this.ResolveSetting(node, o => o.NodeStyle, NodeStyle.Default);
-			return node.HasCheckedState || style == NodeStyle.CheckBox || style == NodeStyle.CheckBoxTriState || style == NodeStyle.OptionButton;
+			return node.HasCheckedState || style == NodeStyle.CheckBox || style == NodeStyle.CheckBoxTriState || style == NodeStyle.OptionButton || style == NodeStyle.Synchronized;
 		}
 
 		private Rectangle GetCheckBoxBounds(UltraTreeNode node)
@@ -1843,6 +1846,10 @@ namespace Infragistics.Win.UltraWinTree
 			else if (element is NodeCellUIElement)
 			{
 				this.PaintCell(graphics, (NodeCellUIElement)element);
+			}
+			else if (element is NodeClientAreaUIElement)
+			{
+				this.PaintColumnHeaders(graphics);
 			}
 			else if (element is HorizontalScrollbarUIElement || element is VerticalScrollbarUIElement)
 			{
@@ -1931,7 +1938,7 @@ namespace Infragistics.Win.UltraWinTree
 			}
 		}
 
-		/// <summary>A cell: its caption (where labels show) in the node's colour, then its value on the cell's resolved appearance, with the border its BorderStyleCell asks for; the active cell has a focus rectangle while the tree has the focus.</summary>
+		/// <summary>A cell: its caption (where labels show) in the node's colour, then its value on the cell's resolved appearance, with the border its BorderStyleCell asks for (Default: solid in the Grid view, else none); the active cell has a focus rectangle while the tree has the focus.</summary>
 		private void PaintCell(Graphics graphics, NodeCellUIElement element)
 		{
 			UltraTreeNodeCell cell = element.Cell;
@@ -1956,7 +1963,8 @@ namespace Infragistics.Win.UltraWinTree
 					: new SolidBrush(appearance.BackColor))
 					graphics.FillRectangle(brush, rect);
 			}
-			DrawLabelBorder(graphics, rect, this.ResolveBorderStyleCell(cell.Column), appearance.BorderColor);
+			UIElementBorderStyle border = this.ResolveBorderStyleCell(cell.Column);
+			DrawLabelBorder(graphics, rect, border == UIElementBorderStyle.Default && this.ViewStyle == ViewStyle.Grid ? UIElementBorderStyle.Solid : border, appearance.BorderColor);
 			using (Font font = appearance.CreateFont(this.Font))
 				TextRenderer.DrawText(graphics, GetCellText(cell.Node, cell.Column), font ?? this.Font, Rectangle.Inflate(rect, -2, 0), appearance.ForeColor.IsEmpty ? nodeForeColor : appearance.ForeColor, flags | TextFormatFlags.EndEllipsis);
 			if (cell == this.activeCell && this.Focused)

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a node of a tree; its check state is carried to its children and parents.
+// Stand-in for the vendor control library (not its code): a node of a tree; its check state is carried to its children and parents (not for check box and option button styles).
 using System.Collections.Generic;
 using System.Drawing;
 using System.Windows.Forms;
@@ -219,21 +219,30 @@ namespace Infragistics.Win.UltraWinTree
 			}
 		}
 
+		/// <summary>The node's check state; it is carried to the children and parents, unless the node's style gives it a check box or option button of its own (CheckBox, CheckBoxTriState, OptionButton).</summary>
 		public CheckState CheckedState
 		{
 			get { return this.checkedState; }
 			set
 			{
+				UltraTree tree = this.Control;
+				NodeStyle style = tree != null ? tree.ResolveSetting(this, o => o.NodeStyle, NodeStyle.Default) : NodeStyle.Default;
+				bool own = style == NodeStyle.CheckBox || style == NodeStyle.CheckBoxTriState || style == NodeStyle.OptionButton;
 				List<UltraTreeNode> affected = new List<UltraTreeNode>();
-				this.SetCheckedState(value, affected);
+				if (own)
+				{
+					this.checkedState = value;
+					this.HasCheckedState = true;
+				}
+				else
+					this.SetCheckedState(value, affected);
 				affected.Insert(0, this);
-				for (UltraTreeNode parent = this.Parent; parent != null; parent = parent.Parent)
+				for (UltraTreeNode parent = own ? null : this.Parent; parent != null; parent = parent.Parent)
 				{
 					if (parent.UpdateCheckedStateFromChildren())
 						affected.Add(parent);
 				}
 
-				UltraTree tree = this.Control;
 				if (tree != null)
 				{
 					tree.OnAfterCheck(this);

@@ -6,7 +6,7 @@ namespace Infragistics.Win.UltraWinTree
 		Default,
 		Standard,
 		OutlookExpress,
-		/// <summary>Shown with the nodes' columns as the OutlookExpress style shows them.</summary>
+		/// <summary>The nodes' cells side by side in bordered cells, with column headers over each group of sibling nodes.</summary>
 		Grid,
 		FreeForm,
 		CrossTabView,
