@@ -70,8 +70,8 @@ Partial Public Class frm51MiscFeatures
 
 
     ''' <summary>
-    ''' Setting Handled makes this handler the only source of the drop-down's items, so the list
-    ''' shows just the ten range filters added below.
+    ''' Setting Handled keeps the column's values out of the drop-down, so under (All), (Custom),
+    ''' (Blanks) and (NonBlanks) the list shows just the ten range filters added below.
     ''' </summary>
     Private Sub UltraGridSyncrhonousSorting_BeforeRowFilterDropDownPopulate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowFilterDropDownPopulateEventArgs) Handles ultraGridSyncrhonousSorting.BeforeRowFilterDropDownPopulate
         e.Handled = True

@@ -90,7 +90,7 @@ Public Class frmCheckboxInHeaders
             New Infragistics.Win.ValueListItem(Infragistics.Win.UltraWinGrid.HeaderCheckBoxVisibility.Never, "Never")})
     End Sub 'New
 
-    Private Sub InitializeForm()
+    Private Sub InitializeForm() Handles MyBase.Load
         Me.optCheckBoxAlignment.Value = Me.ultraGrid1.DisplayLayout.Override.HeaderCheckBoxAlignment
         Me.optCheckBoxSynchronization.Value = Me.ultraGrid1.DisplayLayout.Override.HeaderCheckBoxSynchronization
 

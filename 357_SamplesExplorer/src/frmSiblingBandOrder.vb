@@ -60,12 +60,13 @@ Public Class frmSiblingBandOrder
         End Get
     End Property
 
-    Private Sub InitializeForm()
+    Private Sub InitializeForm() Handles MyBase.Load
 
         ' Assumes the grid has at least one row, and expands it so the three sibling bands are
         ' visible.
         Me.ultraGrid1.Rows(0).ExpandAll()
-        Me.UpdateSortedBandsList()
+        ' Putting each band at its default place shows the places in the spin boxes and the list.
+        Me.btnReset_Click(Me.btnReset, EventArgs.Empty)
     End Sub
 
     Private Sub UpdateSortedBandsList()

@@ -99,12 +99,12 @@ Public Class Form1Tests
         End Try
     End Sub
 
-    ' The colour near the top right of the cell's own part (its gradient starts at the top), the tree drawn into a picture.
-    Private Shared Function CellColor(tree As UltraTree, cell As UltraTreeNodeCell) As Color
+    ' The colour near the top right of the cell's own part (its gradient starts at the top; below a caption line of the given height), the tree drawn into a picture.
+    Private Shared Function CellColor(tree As UltraTree, cell As UltraTreeNodeCell, Optional captionHeight As Integer = 0) As Color
         Dim element = tree.UIElement.GetDescendant(GetType(Infragistics.Win.UIElement), cell)
         Using picture As New Bitmap(tree.Width, tree.Height)
             tree.DrawToBitmap(picture, New Rectangle(Point.Empty, picture.Size))
-            Return picture.GetPixel(element.Rect.Right - 3, element.Rect.Y + 1)
+            Return picture.GetPixel(element.Rect.Right - 3, element.Rect.Y + captionHeight + 1)
         End Using
     End Function
 
@@ -121,7 +121,7 @@ Public Class Form1Tests
             Dim patient = form.treePatients.Nodes(0)
             AssertNear(Color.Pink, CellColor(form.treePatients, patient.Cells("First Name")))
             AssertNear(Color.Yellow, CellColor(form.treePatients, patient.Nodes(0).Cells("City")))
-            AssertNear(Color.Chartreuse, CellColor(form.treePatients, patient.Nodes(1).Cells("Blood Type")))
+            AssertNear(Color.Chartreuse, CellColor(form.treePatients, patient.Nodes(1).Cells("Blood Type"), form.treePatients.Font.Height))
         Finally
             form.Close()
         End Try
@@ -134,6 +134,9 @@ Public Class Form1Tests
             form.Show()
             Application.DoEvents()
             Dim tree = form.treePatients
+            ' Narrower than the stats lines (their captions above the cells).
+            form.Width -= 300
+            Application.DoEvents()
             Dim plan = tree.Nodes(0).Nodes(1).Cells("HealthCare Plan")
             Assert.True(tree.UIElement.GetDescendant(GetType(Infragistics.Win.UIElement), plan).Rect.Right > tree.ClientSize.Width)
             Dim bar = tree.UIElement.GetDescendant(GetType(HorizontalScrollbarUIElement))

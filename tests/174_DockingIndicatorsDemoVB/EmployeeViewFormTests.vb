@@ -9,7 +9,7 @@ Public Class EmployeeViewFormTests
 
     ' The form reads employees.xml in the folder above the running exe's folder; under the test
     ' runner that is the runner's package folder, so the test puts the part's file there while it runs.
-    Private Shared Function Run(ByVal check As Action(Of EmployeeViewForm)) As Boolean
+    Friend Shared Function Run(ByVal check As Action(Of EmployeeViewForm)) As Boolean
         Dim target = Path.Combine(Path.GetDirectoryName(Path.GetDirectoryName(Application.ExecutablePath)), "employees.xml")
         Dim made = Not File.Exists(target)
         If made Then File.Copy(Path.Combine(Path.GetDirectoryName(GetType(EmployeeViewFormTests).Assembly.Location), "employees.xml"), target)

@@ -19,9 +19,13 @@ Public Class FontBoxTests
         Try
             form.Show()
             form.timer1.Enabled = False
-            Application.DoEvents()
-            Dim boxes = All(form).OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.OfType(Of ToolStripComboBox)()).ToArray()
-            Assert.Equal({form.Font.Name, form.Font.Size.ToString()}, boxes.Select(Function(b) b.Text).ToArray())
+            Dim boxes = Function() All(form).OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.OfType(Of ToolStripComboBox)()).ToArray()
+            ' The manager shows its tools' values when the application is idle: wait for the font's name to show.
+            Dim waited = Stopwatch.StartNew()
+            Do
+                Application.DoEvents()
+            Loop Until boxes().Any(Function(b) b.Text = form.Font.Name) OrElse waited.ElapsedMilliseconds > 10000
+            Assert.Equal({form.Font.Name, form.Font.Size.ToString()}, boxes().Select(Function(b) b.Text).ToArray())
         Finally
             form.timer1.Enabled = False
             form.timer1.Dispose()

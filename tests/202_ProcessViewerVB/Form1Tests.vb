@@ -51,6 +51,11 @@ Public Class Form1Tests
     Public Sub Timer_ListsProcesses_AndSelectingOneShowsItInPropertyPane()
         LoadProcesses()
         Dim processes = Find(Of ListView)("lvProcesses")
+        ' A tick of the load timer that the form's activation started may still be on its way: wait until the list is loaded and ready.
+        Dim waited = Stopwatch.StartNew()
+        While form.ultraStatusBar1.Panels(0).Text <> "Ready" AndAlso waited.ElapsedMilliseconds < 10000
+            Application.DoEvents()
+        End While
         Assert.True(processes.Items.Count > 0)
         Assert.Equal("Ready", form.ultraStatusBar1.Panels(0).Text)
 

@@ -156,7 +156,8 @@ Public Class GanttViewPrintDemoTests
         Dim form = Shown()
         Try
             Dim document = GanttViewPrintDemoTests.Document(form)
-            ' 56 tasks at one to a line take two pages; the root task alone takes one.
+            ' The root is collapsed: checked, its 56 tasks at one to a line take two pages; unchecked, the root task alone takes one.
+            Part(Of UltraCalendarInfo)(form, "ultraCalendarInfo1").Tasks(0).Expanded = False
             Assert.Equal({True, False}, PrintPages(document).ToArray())
             Part(Of UltraCheckEditor)(form, "chkExpandTasksonPrint").Checked = False
             Assert.Equal({False}, PrintPages(document).ToArray())

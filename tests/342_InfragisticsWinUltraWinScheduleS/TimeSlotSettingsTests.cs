@@ -174,11 +174,11 @@ namespace InfragisticsWinUltraWinScheduleS342.Tests
                 Assert.False(add.Enabled);
                 DragSlots(dayView, TimeSpan.FromHours(9), TimeSpan.FromHours(10.5));
                 Assert.True(add.Enabled);
-                Assert.Equal(new TimeRange(TimeSpan.FromHours(9), TimeSpan.FromHours(11)).ToString(true), Field<Label>(form, "lblSelectedTimeRange").Text);
+                Assert.Equal(new TimeRange(TimeSpan.FromHours(9), new TimeSpan(10, 59, 0)).ToString(true), Field<Label>(form, "lblSelectedTimeRange").Text);
                 AnswerNextMessageBox("Yes");
                 add.PerformClick();
                 TimeRangesCollection hours = owner.DayOfWeekSettings[System.DayOfWeek.Monday].WorkingHours;
-                Assert.Equal(new[] { new TimeRange(TimeSpan.FromHours(9), TimeSpan.FromHours(11)) }, hours.ToArray());
+                Assert.Equal(new[] { new TimeRange(TimeSpan.FromHours(9), new TimeSpan(10, 59, 0)) }, hours.ToArray());
                 Assert.Empty(original.DayOfWeekSettings[System.DayOfWeek.Monday].WorkingHours);
 
                 DragSlots(dayView, TimeSpan.FromHours(10), TimeSpan.FromHours(10));
@@ -196,7 +196,8 @@ namespace InfragisticsWinUltraWinScheduleS342.Tests
             {
                 UltraDayView dayView = Field<UltraDayView>(form, "dayView");
                 string text = null;
-                Func<double, double, string> range = (from, to) => new TimeRange(TimeSpan.FromHours(from), TimeSpan.FromHours(to)).ToString(true);
+                // A selection ends where its last slot ends, a minute before the next slot.
+                Func<double, double, string> range = (from, to) => new TimeRange(TimeSpan.FromHours(from), TimeSpan.FromHours(to).Add(TimeSpan.FromMinutes(-1))).ToString(true);
                 DragSlots(dayView, TimeSpan.FromHours(9), TimeSpan.FromHours(10.5));
                 AnswerNextMessageBox("Yes", t => text = t);
                 Field<Button>(form, "cmdAdd").PerformClick();
@@ -265,7 +266,7 @@ namespace InfragisticsWinUltraWinScheduleS342.Tests
                 Field<Button>(form, "cmdAdd").PerformClick();
                 TimeRangeAppearancesCollection appearances = owner.DayOfWeekSettings[System.DayOfWeek.Monday].TimeRangeAppearances;
                 Assert.Equal(1, appearances.Count);
-                TimeRangeAppearance added = appearances[new TimeRange(TimeSpan.FromHours(13), TimeSpan.FromHours(14))];
+                TimeRangeAppearance added = appearances[new TimeRange(TimeSpan.FromHours(13), new TimeSpan(13, 59, 0))];
                 Assert.Equal(Color.Beige, added.Appearance.BackColor);
                 Assert.Same(added, ((TimeRangeAppearancePropertyGridWrapper)Field<PropertyGrid>(form, "pgAppearances").SelectedObject).TimeRangeAppearance);
                 AnswerNextMessageBox("Yes");

@@ -1268,8 +1268,8 @@ Public Class FormsBTests
             ' The grid has its room between the title panel and the properties panel.
             Assert.True(g.Top >= CType(Ctl(f, "Panel1"), Control).Bottom AndAlso g.Bottom <= CType(Ctl(f, "Splitter2"), Control).Top AndAlso g.Height > 100)
             Application.DoEvents()
-            ' The mouse over a cell lists the cell element's properties and ancestors and colours the cell.
-            Dim cell As UltraGridCell = g.Rows(1).Cells("FirstName")
+            ' The mouse over a cell lists the cell element's properties and ancestors and colours the cell (the first row's: the rows' spacing takes the second below the grid).
+            Dim cell As UltraGridCell = g.Rows(0).Cells("FirstName")
             Dim cellRect As Rectangle = g.DisplayLayout.UIElement.GetDescendant(GetType(CellUIElement), cell).Rect
             Invoke(g, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, cellRect.X + 5, cellRect.Y + 5, 0))
             Dim list As ListView = CType(Ctl(f, "lvwProperties"), ListView)

@@ -128,7 +128,7 @@ Public Class Issue88GridSamplesTests
         End Try
     End Sub
 
-    ' frmSiblingBandOrder: Child Band 1 set to position 2 shows under Child Band 2 in an expanded row.
+    ' frmSiblingBandOrder: Child Band 1 set to position 2 shows last, under Child Bands 2 and 3, in an expanded row.
     <Fact>
     Public Sub SiblingBandOrder_PositionMovesTheChildBand()
         Dim explorer As frmMain = NewExplorer()
@@ -138,8 +138,8 @@ Public Class Issue88GridSamplesTests
             Field(Of Infragistics.Win.UltraWinEditors.UltraNumericEditor)(form, "uneChild1").Value = 2
             grid.Rows(0).Expanded = True
             Dim top As Func(Of String, Integer) = Function(key) grid.Rows(0).ChildBands(key).Rows(0).GetUIElement().Rect.Top
-            Assert.True(top("Child Band 2") < top("Child Band 1"))
-            Assert.True(top("Child Band 1") < top("Child Band 3"))
+            Assert.True(top("Child Band 2") < top("Child Band 3"))
+            Assert.True(top("Child Band 3") < top("Child Band 1"))
         Finally
             explorer.Dispose()
         End Try

@@ -61,23 +61,20 @@ Public Class Issue93GridTests
         End Try
     End Sub
 
-    ' frmUltraDataSource2: the Text filter lists (All), the values and the sample's ranges; picking "A-F" applies that range's Match condition.
+    ' frmUltraDataSource2: the Text filter lists (All) and the sample's ranges; picking "A-F" applies that range's Match condition.
     <Fact>
     Public Sub ExternalSorting_TextRangeFiltersTheRows()
         Dim explorer As frmMain = NewExplorer()
         Try
             Dim form As frmUltraDataSource2 = Open(Of frmUltraDataSource2)(explorer, "UltraDataSource2")
             Dim grid As UltraGrid = form.UltraGrid1
-            ' The list holds the first thousand distinct values in order.
-            Dim first As String = ShownTexts(grid, "Text").Distinct(StringComparer.CurrentCultureIgnoreCase).Take(1000).OrderBy(Function(t) t, StringComparer.CurrentCultureIgnoreCase).First()
             Dim header As Rectangle = grid.DisplayLayout.Bands(0).Columns("Text").Header.GetUIElement().Rect
             Invoke(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, header.Right - 8, header.Y + header.Height \ 2, 0))
             Dim menu As ContextMenuStrip = Field(Of ContextMenuStrip)(grid, "filterDropDown")
             Dim box As ListBox = DirectCast(menu.Items.OfType(Of ToolStripControlHost)().Single().Control, ListBox)
             Dim texts As List(Of String) = box.Items.Cast(Of ValueListItem)().Select(Function(i) i.DisplayText).ToList()
-            Assert.Equal("(All)", texts(0))
-            Assert.Equal(first, texts(1))
-            Assert.DoesNotContain("(Blanks)", texts)
+            ' The handler sets Handled: the list holds (All) and its ranges, not the column's values.
+            Assert.Equal(New String() {"(All)", "A-F", "G-K", "L-P", "Q-Z"}, texts.ToArray())
             box.SelectedIndex = texts.IndexOf("A-F")
             Invoke(box, "OnClick", EventArgs.Empty)
             Dim shown As List(Of String) = ShownTexts(grid, "Text")

@@ -140,6 +140,8 @@ namespace UltraGanttViewPrintDemo_CS.Tests
         [Fact]
         public void ExpandCheckBox_DecidesWhetherChildTasksArePrinted()
         {
+            // The root is collapsed: checked, its child tasks are printed all the same; unchecked, not.
+            this.Part<UltraCalendarInfo>("ultraCalendarInfo1").Tasks.Single().Expanded = false;
             Assert.Equal(new[] { true, false }, PrintPages(this.Document).ToArray());
             this.Part<UltraCheckEditor>("chkExpandTasksonPrint").Checked = false;
             Assert.Equal(new[] { false }, PrintPages(this.Document).ToArray());

@@ -14,9 +14,11 @@ namespace Infragistics.Stubs.Tests
 {
 	// 304_Win: the task dialog's predecessors page - opening it on a task, validating what is
 	// entered in its grid and saving the dependencies back to the task.
-	public class TaskDialogPredecessorsPageTests
+	public class TaskDialogPredecessorsPageTests : IDisposable
 	{
 		private readonly CalendarInfo calendar = new CalendarInfo();
+		// The page shows its errors in a message box: a timer (ticking inside the box's loop) answers it.
+		private readonly Timer answer = new Timer { Interval = 50 };
 		private readonly Project project;
 		private readonly Task a, b, b1, c, d;
 
@@ -34,6 +36,18 @@ namespace Infragistics.Stubs.Tests
 			this.calendar.Tasks.Add(new Task { Name = "E", RowNumber = 1, Project = new Project { CalendarInfo = this.calendar }, CalendarInfo = this.calendar });
 			this.c.Dependencies.Add(this.a, TaskDependencyType.FinishToStart);
 			this.d.Dependencies.Add(this.c, TaskDependencyType.FinishToStart);
+			this.answer.Tick += (s, e) =>
+			{
+				Form box = Application.OpenForms.Cast<Form>().FirstOrDefault(f => f.GetType().Name == "MessageBoxForm" && f.Visible);
+				if (box != null)
+					box.Controls.OfType<Button>().First().PerformClick();
+			};
+			this.answer.Start();
+		}
+
+		public void Dispose()
+		{
+			this.answer.Dispose();
 		}
 
 		private Task NewTask(string name, int rowNumber)

@@ -19,11 +19,17 @@ namespace Infragistics.Documents.Excel
 			this.cellReferenceMode = cellReferenceMode;
 		}
 
-		/// <summary>Parses the text ("=..." in the reference mode); a text the engine cannot read gives the exception instead.</summary>
+		/// <summary>Parses the text ("=..." in the reference mode); a text without the "=" or one the engine cannot read gives the exception instead.</summary>
 		public static bool TryParse(string value, CellReferenceMode cellReferenceMode, WorkbookFormat format, out Formula formula, out FormulaParseException exception)
 		{
 			formula = null;
 			exception = null;
+			// A formula starts with "=": anything else (an empty text too) is no formula.
+			if (value == null || !value.TrimStart().StartsWith("=", StringComparison.Ordinal))
+			{
+				exception = new FormulaParseException("A formula must start with an equal sign (=).", null);
+				return false;
+			}
 			try
 			{
 				using (XLWorkbook workbook = new XLWorkbook())

@@ -3,9 +3,18 @@ namespace Infragistics.Win.DataVisualization
 {
     public enum MarkerType
     {
-        None,
-        Circle,
         Unset,
-        Automatic
+        None,
+        Automatic,
+        Circle,
+        Triangle,
+        Pyramid,
+        Square,
+        Diamond,
+        Pentagon,
+        Hexagon,
+        Tetragram,
+        Pentagram,
+        Hexagram
     }
 }

@@ -61,6 +61,14 @@ namespace Infragistics.Win.Misc
             this.InvalidateScrollBars();
         }
 
+        /// <summary>A wheel scroll draws them anew too.</summary>
+        protected override void OnMouseWheel(MouseEventArgs e)
+        {
+            base.OnMouseWheel(e);
+            this.Invalidate(true);
+            this.InvalidateScrollBars();
+        }
+
         /// <summary>The back colour the designer writes for the area; it is the area's BackColor.</summary>
         public Color BackColorInternal
         {

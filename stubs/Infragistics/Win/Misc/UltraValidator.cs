@@ -19,9 +19,16 @@ namespace Infragistics.Win.Misc
 
 		public UltraValidator()
 		{
+			// A change of the error appearance shows at once on the controls in error.
+			this.ErrorAppearance.Changed += (sender, e) =>
+			{
+				foreach (Control control in new List<Control>(this.colorsBeforeError.Keys))
+					this.ShowErrorColors(control);
+			};
 		}
 
 		public UltraValidator(IContainer container)
+			: this()
 		{
 			container.Add(this);
 		}
@@ -163,9 +170,7 @@ namespace Infragistics.Win.Misc
 		{
 			if (!this.colorsBeforeError.ContainsKey(control))
 				this.colorsBeforeError[control] = new[] { control.BackColor, control.ForeColor };
-			System.Drawing.Color[] before = this.colorsBeforeError[control];
-			control.BackColor = this.ErrorAppearance.BackColor.IsEmpty ? before[0] : this.ErrorAppearance.BackColor;
-			control.ForeColor = this.ErrorAppearance.ForeColor.IsEmpty ? before[1] : this.ErrorAppearance.ForeColor;
+			this.ShowErrorColors(control);
 			string caption = ns.Caption ?? string.Empty;
 			switch (ns.Action)
 			{
@@ -189,6 +194,14 @@ namespace Infragistics.Win.Misc
 					this.errorImages.SetError(control, ns.Text);
 					break;
 			}
+		}
+
+		/// <summary>The error appearance's colours on a control in error (its own where the appearance has none).</summary>
+		private void ShowErrorColors(Control control)
+		{
+			System.Drawing.Color[] before = this.colorsBeforeError[control];
+			control.BackColor = this.ErrorAppearance.BackColor.IsEmpty ? before[0] : this.ErrorAppearance.BackColor;
+			control.ForeColor = this.ErrorAppearance.ForeColor.IsEmpty ? before[1] : this.ErrorAppearance.ForeColor;
 		}
 
 		/// <summary>A valid control gets its own colours back and loses its error image.</summary>

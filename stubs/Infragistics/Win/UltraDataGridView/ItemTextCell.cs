@@ -2,9 +2,9 @@
 namespace Infragistics.Win.UltraDataGridView
 {
 	/// <summary>Shows its value's item text from its column's items; text typed into it is written back as that item's data value.</summary>
-	internal sealed class ItemTextCell : System.Windows.Forms.DataGridViewTextBoxCell
+	internal class ItemTextCell : System.Windows.Forms.DataGridViewTextBoxCell
 	{
-		private IValueList List
+		protected IValueList List
 		{
 			get { return this.OwningColumn is UltraColumnBase ? ((UltraColumnBase)this.OwningColumn).ItemList : null; }
 		}

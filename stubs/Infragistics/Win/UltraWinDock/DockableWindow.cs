@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): the window of a docked pane, holding the pane's control below a caption (pane text, menu, pin and close buttons); the caption activates, drags (to another dock area) and, double-clicked, floats or docks the pane.
+// Stand-in for the vendor control library (not its code): the window of a docked pane, holding the pane's control below a caption (pane text, menu, pin and close buttons); the caption activates, drags (to dock or float the pane where it is let go) and, double-clicked, floats or docks the pane.
 using System;
 using System.Collections.Generic;
 using System.Drawing;
@@ -222,6 +222,8 @@ namespace Infragistics.Win.UltraWinDock
 			this.dropPoint = this.PointToScreen(e.Location);
 			this.SetHotElement(this.ElementFromPoint(e.Location));
 			DockableControlPane pane = this.Pane;
+			if (this.dragging && pane != null)
+				this.Owner.OnDragMove(pane, this.dropPoint, this.dragStart);
 			if (!this.mouseDownOnCaption || this.dragging || pane == null || e.Button != MouseButtons.Left)
 				return;
 			Size dragSize = SystemInformation.DragSize;
@@ -233,10 +235,11 @@ namespace Infragistics.Win.UltraWinDock
 				this.dragging = true;
 				this.Capture = true;
 				this.Cursor = Cursors.SizeAll;
+				this.Owner.OnDragMove(pane, this.dropPoint, this.dragStart);
 			}
 		}
 
-		/// <summary>Releasing a dragged caption over another dock area moves the pane there (the place of the last move: under Mono a captured release outside the window reports a wrong place).</summary>
+		/// <summary>Releasing a dragged caption docks the pane where the outline showed, or floats it there (the place of the last move: under Mono a captured release outside the window reports a wrong place).</summary>
 		protected override void OnMouseUp(MouseEventArgs e)
 		{
 			base.OnMouseUp(e);
@@ -248,7 +251,7 @@ namespace Infragistics.Win.UltraWinDock
 			this.Cursor = Cursors.Default;
 			DockableControlPane pane = this.Pane;
 			if (pane != null)
-				this.Owner.OnDragDrop(pane, this.dropPoint);
+				this.Owner.OnDragDrop(pane, this.dropPoint, this.dragStart);
 		}
 
 		/// <summary>A double click on the caption floats or docks the pane (unless its double click action is None).</summary>

@@ -12,7 +12,7 @@ using Infragistics.Shared;
 
 namespace Infragistics.Win.UltraWinDock
 {
-	public class UltraDockManager : Component, ISupportInitialize
+	public partial class UltraDockManager : Component, ISupportInitialize
 	{
 		private readonly DockAreasCollection dockAreas;
 		private readonly DockableGroupSettings defaultGroupSettings = new DockableGroupSettings();
@@ -276,15 +276,15 @@ namespace Infragistics.Win.UltraWinDock
 					}
 				}
 			}
-			foreach (DockAreaPane area in this.dockAreas)
-			{
-				if (this.areaControls.ContainsKey(area))
-					continue;
-				DockStyle side = SideOf(area.DockedLocation, area.Key);
-				WindowDockingArea free = areas.FirstOrDefault(a => !this.areaControls.ContainsValue(a) && a.Dock == side) ?? areas.FirstOrDefault(a => !this.areaControls.ContainsValue(a));
-				if (free != null)
-					this.areaControls[area] = free;
-			}
+			// The other areas take free docking area controls: first each one on its own side, then any left.
+			foreach (bool sameSide in new[] { true, false })
+				foreach (DockAreaPane area in this.dockAreas.Where(a => !this.areaControls.ContainsKey(a)).ToList())
+				{
+					DockStyle side = SideOf(area.DockedLocation, area.Key);
+					WindowDockingArea free = areas.FirstOrDefault(a => !this.areaControls.ContainsValue(a) && (!sameSide || a.Dock == side));
+					if (free != null)
+						this.areaControls[area] = free;
+				}
 			foreach (DockableControlPane pane in this.ControlPanes)
 			{
 				DockableWindow window = pane.DockableWindow;
@@ -462,9 +462,7 @@ namespace Infragistics.Win.UltraWinDock
 					return;
 				if (window.Parent != control)
 					control.Controls.Add(window);
-				// Shown before it is sized: under Mono a list view sized while hidden (unpinned) keeps its column headers unmapped until sized when shown.
-				window.Visible = true;
-				window.Bounds = rect;
+				ShowWindow(window, rect);
 				window.Invalidate();
 				return;
 			}
@@ -502,6 +500,15 @@ namespace Infragistics.Win.UltraWinDock
 				this.LayoutPane(control, shown[i], part);
 				offset += extent + gap;
 			}
+		}
+
+		/// <summary>Shows the window, then resizes it to the bounds: under Mono a list view laid out while hidden (its items changed) or sized in a hidden parent keeps its column headers unmapped until it is resized while shown.</summary>
+		private static void ShowWindow(DockableWindow window, Rectangle bounds)
+		{
+			window.Visible = true;
+			if (window.Size == bounds.Size)
+				window.Height = Math.Max(0, bounds.Height - 1);
+			window.Bounds = bounds;
 		}
 
 		/// <summary>Shows the flown-out pane's window in the auto-hide control beside its tab area.</summary>
@@ -542,11 +549,10 @@ namespace Infragistics.Win.UltraWinDock
 			// Put in afresh: under Mono a window hidden and shown again in the same parent stays unmapped (blank).
 			if (window.Parent == autoHide)
 				autoHide.Controls.Remove(window);
-			autoHide.Controls.Add(window);
-			window.Bounds = autoHide.ClientRectangle;
-			window.Visible = true;
 			autoHide.Visible = true;
 			autoHide.BringToFront();
+			autoHide.Controls.Add(window);
+			ShowWindow(window, autoHide.ClientRectangle);
 		}
 
 		/// <summary>Slides the unpinned pane out (or back in when it is out).</summary>
@@ -749,23 +755,6 @@ namespace Infragistics.Win.UltraWinDock
 			if (this.BeforeDockChangeStart != null)
 				this.BeforeDockChangeStart(this, e);
 			return !e.Cancel;
-		}
-
-		/// <summary>A pane dropped at a screen point over another dock area moves to the end of that area.</summary>
-		internal void OnDragDrop(DockableControlPane pane, Point screenPoint)
-		{
-			if (this.HostControl == null)
-				return;
-			foreach (KeyValuePair<DockAreaPane, WindowDockingArea> entry in this.areaControls)
-			{
-				WindowDockingArea control = entry.Value;
-				if (control.Visible && control.RectangleToScreen(control.ClientRectangle).Contains(screenPoint))
-				{
-					if (entry.Key != pane.DockAreaPane)
-						this.MovePane(pane, entry.Key, entry.Key.Panes.Count);
-					return;
-				}
-			}
 		}
 
 		/// <summary>Moves the pane into the group at the index: BeforeDockChange (which may cancel the move), then AfterDockChange. False when cancelled.</summary>

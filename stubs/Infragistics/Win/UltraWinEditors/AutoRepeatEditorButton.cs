@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): an editor button that repeats its click while held down (a click raises it once).
+// Stand-in for the vendor control library (not its code): an editor button that repeats its click while held down (EditorButtonStrip repeats it).
 namespace Infragistics.Win.UltraWinEditors
 {
 	public class AutoRepeatEditorButton : EditorButton
@@ -11,8 +11,8 @@ namespace Infragistics.Win.UltraWinEditors
 		{
 		}
 
-		/// <summary>Milliseconds before the click starts repeating, and between repeats (kept as set).</summary>
-		public int InitialDelay { get; set; }
-		public int Interval { get; set; }
+		/// <summary>Milliseconds before the click starts repeating, and between repeats.</summary>
+		public int InitialDelay { get; set; } = 500;
+		public int Interval { get; set; } = 100;
 	}
 }

@@ -223,9 +223,29 @@ namespace Infragistics.Win.UltraWinEditors
 				if (state != null)
 					control.Text = Check(state);
 			};
+			if (button is AutoRepeatEditorButton)
+				Repeat(control, (AutoRepeatEditorButton)button);
 			int width = push != null && push.Width > 0 ? push.Width : System.Math.Max(buttonWidth, System.Math.Min(owner.ClientSize.Width / 5, TextRenderer.MeasureText(control.Text, control.Font).Width + 2));
 			Place(strip, button, control, offset, fromRight, width);
 			return width;
+		}
+
+		/// <summary>While an auto-repeat button is held its click repeats: after its InitialDelay milliseconds, then every Interval.</summary>
+		private static void Repeat(Button control, AutoRepeatEditorButton button)
+		{
+			Timer timer = new Timer();
+			timer.Tick += (sender, e) =>
+			{
+				timer.Interval = System.Math.Max(1, button.Interval);
+				button.PerformClick();
+			};
+			control.MouseDown += (sender, e) =>
+			{
+				timer.Interval = System.Math.Max(1, button.InitialDelay);
+				timer.Start();
+			};
+			control.MouseUp += (sender, e) => timer.Stop();
+			control.Disposed += (sender, e) => timer.Dispose();
 		}
 
 		private static string Check(StateEditorButton state)

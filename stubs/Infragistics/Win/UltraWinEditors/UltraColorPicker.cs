@@ -8,12 +8,12 @@ namespace Infragistics.Win.UltraWinEditors
 {
     public class UltraColorPicker : Control, ISupportInitialize, IProvidesEmbeddableEditor
     {
-		private EditorWithCombo embeddableEditor;
+		private ColorPickerEditor embeddableEditor;
 
-		/// <summary>The control's editor (an editor with a drop-down, as the colours drop down), for a tree or grid that embeds it.</summary>
+		/// <summary>The control's editor (its drop-down offers the colours), for a tree or grid that embeds it.</summary>
 		EmbeddableEditorBase IProvidesEmbeddableEditor.Editor
 		{
-			get { return this.embeddableEditor ?? (this.embeddableEditor = new EditorWithCombo()); }
+			get { return this.embeddableEditor ?? (this.embeddableEditor = new ColorPickerEditor()); }
 		}
 
         public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();

@@ -101,14 +101,14 @@ namespace Infragistics.Win.UltraWinEditors
 			}
 		}
 
-		/// <summary>Hosts the editing control over the cell with the cell's value (clicking it where EnterEditModeAndClick is set); a press elsewhere on the host or a wheel turn ends the edit.</summary>
-		internal void EditCell(Control host, Rectangle bounds, Infragistics.Win.UltraWinGrid.UltraGridCell cell)
+		/// <summary>Hosts the editing control over the cell with the cell's value (clicking it where EnterEditModeAndClick is set), focusing the part of it at the host's point clicked; a press elsewhere on the host or a wheel turn ends the edit.</summary>
+		internal void EditCell(Control host, Rectangle bounds, Infragistics.Win.UltraWinGrid.UltraGridCell cell, Point clicked)
 		{
-			this.EditCell(host, bounds, cell.Value, cell.Text, value => { if (!Equals(value, cell.Value)) cell.Value = value; });
+			this.EditCell(host, bounds, cell.Value, cell.Text, value => { if (!Equals(value, cell.Value)) cell.Value = value; }, clicked);
 		}
 
-		/// <summary>Hosts the editing control over a cell of the host showing the value and text; the value edited goes to commit when the edit ends.</summary>
-		internal void EditCell(Control host, Rectangle bounds, object cellValue, string cellText, System.Action<object> commit)
+		/// <summary>Hosts the editing control over a cell of the host showing the value and text, focusing the part of it at the host's point clicked (if given); the value edited goes to commit when the edit ends.</summary>
+		internal void EditCell(Control host, Rectangle bounds, object cellValue, string cellText, System.Action<object> commit, Point? clicked = null)
 		{
 			this.EndEdit();
 			if (this.editHost != host)
@@ -135,6 +135,19 @@ namespace Infragistics.Win.UltraWinEditors
 			this.editingControl.Visible = true;
 			this.editingControl.BringToFront();
 			this.editingControl.Focus();
+			// The innermost child under the click takes the focus where it can (a field of a user control).
+			if (clicked.HasValue)
+			{
+				Control target = this.editingControl;
+				Point point = new Point(clicked.Value.X - target.Left, clicked.Value.Y - target.Top);
+				for (Control child = target.GetChildAtPoint(point); child != null; child = target.GetChildAtPoint(point))
+				{
+					point.Offset(-child.Left, -child.Top);
+					target = child;
+				}
+				if (target != this.editingControl && target.CanSelect)
+					target.Focus();
+			}
 			IButtonControl button = this.editingControl as IButtonControl;
 			if (this.EnterEditModeMouseBehavior == EnterEditModeMouseBehavior.EnterEditModeAndClick && button != null)
 				button.PerformClick();

@@ -203,7 +203,12 @@ namespace Infragistics.Win.UltraWinEditors
 		public Infragistics.Win.UltraWinMaskedEdit.MaskMode MaskDisplayMode { get; set; }
 		public char PromptChar { get; set; }
 		public ButtonDisplayStyle SpinButtonDisplayStyle { get; set; }
-		public ButtonAlignment SpinButtonAlignment { get; set; }
+		/// <summary>The edge the up-down arrows show on.</summary>
+		public ButtonAlignment SpinButtonAlignment
+		{
+			get { return this.UpDownAlign == LeftRightAlignment.Left ? ButtonAlignment.Left : ButtonAlignment.Right; }
+			set { this.UpDownAlign = value == ButtonAlignment.Left ? LeftRightAlignment.Left : LeftRightAlignment.Right; }
+		}
 		public bool SpinWrap { get; set; }
 		public SpinWrapBehavior SpinWrapBehavior { get; set; }
 

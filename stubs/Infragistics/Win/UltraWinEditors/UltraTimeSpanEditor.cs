@@ -10,6 +10,11 @@ namespace Infragistics.Win.UltraWinEditors
 	{
 		private Infragistics.Win.TimeSpanFormat format;
 
+		public UltraTimeSpanEditor()
+		{
+			this.FormatInfo.Changed += (sender, e) => this.Text = this.Show(this.timeSpan);
+		}
+
 		/// <summary>The unit the span shows in (a number of minutes, hours, days or weeks; Default and HoursMinutesSeconds as d.hh:mm:ss) and spins by.</summary>
 		public Infragistics.Win.TimeSpanFormat Format
 		{
@@ -20,16 +25,18 @@ namespace Infragistics.Win.UltraWinEditors
 		/// <summary>One unit of the Format: a minute, hour, day or week (a second for HoursMinutesSeconds, a day for Default).</summary>
 		private TimeSpan Unit
 		{
-			get
+			get { return UnitOf(this.format); }
+		}
+
+		private static TimeSpan UnitOf(Infragistics.Win.TimeSpanFormat format)
+		{
+			switch (format)
 			{
-				switch (this.format)
-				{
-					case Infragistics.Win.TimeSpanFormat.Minutes: return TimeSpan.FromMinutes(1);
-					case Infragistics.Win.TimeSpanFormat.Hours: return TimeSpan.FromHours(1);
-					case Infragistics.Win.TimeSpanFormat.Weeks: return TimeSpan.FromDays(7);
-					case Infragistics.Win.TimeSpanFormat.HoursMinutesSeconds: return TimeSpan.FromSeconds(1);
-					default: return TimeSpan.FromDays(1);
-				}
+				case Infragistics.Win.TimeSpanFormat.Minutes: return TimeSpan.FromMinutes(1);
+				case Infragistics.Win.TimeSpanFormat.Hours: return TimeSpan.FromHours(1);
+				case Infragistics.Win.TimeSpanFormat.Weeks: return TimeSpan.FromDays(7);
+				case Infragistics.Win.TimeSpanFormat.HoursMinutesSeconds: return TimeSpan.FromSeconds(1);
+				default: return TimeSpan.FromDays(1);
 			}
 		}
 
@@ -37,10 +44,10 @@ namespace Infragistics.Win.UltraWinEditors
 		{
 			if (this.format == Infragistics.Win.TimeSpanFormat.Default || this.format == Infragistics.Win.TimeSpanFormat.HoursMinutesSeconds)
 				return value.ToString();
-			return (value.Ticks / (double)this.Unit.Ticks).ToString("0.##") + " " + this.format.ToString().ToLowerInvariant();
+			return (value.Ticks / (double)this.Unit.Ticks).ToString("0.##") + " " + this.FormatInfo.TextOf(this.format);
 		}
 
-		/// <summary>Reads text typed over the shown span: a span (d.hh:mm:ss) or a number of the Format's units; the span is held inside MinValue..MaxValue.</summary>
+		/// <summary>Reads text typed over the shown span: a span (d.hh:mm:ss) or a number of the Format's units (or of the unit whose FormatInfo text follows it); the span is held inside MinValue..MaxValue.</summary>
 		private void TakeText()
 		{
 			TimeSpan typed;
@@ -48,11 +55,16 @@ namespace Infragistics.Win.UltraWinEditors
 			string text = this.Text.Trim();
 			if (text == this.Show(this.timeSpan))
 				return;
-			string number = text.Split(' ')[0];
+			string[] parts = text.Split(new[] { ' ' }, 2);
+			string number = parts[0];
+			TimeSpan unit = this.Unit;
+			foreach (Infragistics.Win.TimeSpanFormat named in new[] { Infragistics.Win.TimeSpanFormat.Minutes, Infragistics.Win.TimeSpanFormat.Hours, Infragistics.Win.TimeSpanFormat.Days, Infragistics.Win.TimeSpanFormat.Weeks })
+				if (parts.Length > 1 && string.Equals(parts[1].Trim(), this.FormatInfo.TextOf(named), StringComparison.CurrentCultureIgnoreCase))
+					unit = UnitOf(named);
 			if (text.Contains(":") && TimeSpan.TryParse(text, out typed))
 				this.TimeSpan = this.Bound(typed);
 			else if (double.TryParse(number, out units))
-				this.TimeSpan = this.Bound(TimeSpan.FromTicks((long)(units * this.Unit.Ticks)));
+				this.TimeSpan = this.Bound(TimeSpan.FromTicks((long)(units * unit.Ticks)));
 		}
 
 		private TimeSpan Bound(TimeSpan value)
@@ -146,8 +158,8 @@ namespace Infragistics.Win.UltraWinEditors
 			get { return this.spinButtonVisible; }
 			set { this.spinButtonVisible = value; this.ShowSpinButtons(); }
 		}
-		/// <summary>The editor's format settings object (shown in a property grid); a plain object here.</summary>
-		public object FormatInfo { get; } = new object();
+		/// <summary>The unit texts the span is shown and read with; a change shows the span again.</summary>
+		public Infragistics.Win.TimeSpanFormatInfo FormatInfo { get; } = new Infragistics.Win.TimeSpanFormatInfo();
 
 		/// <summary>Leaving the box takes the typed span and raises BeforeExitEditMode; a cancel keeps the focus.</summary>
 		protected override void OnValidating(CancelEventArgs e)

@@ -368,12 +368,25 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		private Rectangle GetHeaderBounds(int index)
 		{
 			int selected = this.groups.IndexOf(this.SelectedGroup);
-			int top = this.ClientSize.Height - (this.groups.Count - index) * HeaderHeight;
+			int top = this.ClientSize.Height - this.HeadersHeight(index, this.groups.Count);
 			if (this.IsStacked && index <= selected)
-				top = index * HeaderHeight;
+				top = this.HeadersHeight(0, index);
 			else if (this.IsStacked && this.style != UltraExplorerBarStyle.Listbar)
-				top = this.ContentBounds.Bottom + (index - selected - 1) * HeaderHeight;
-			return new Rectangle(0, top, this.ClientSize.Width, HeaderHeight);
+				top = this.ContentBounds.Bottom + this.HeadersHeight(selected + 1, index);
+			return new Rectangle(0, top, this.ClientSize.Width, this.HeadersHeight(index, index + 1));
+		}
+
+		/// <summary>The height of the headers of the groups from start up to end (a group whose HeaderVisible is False, in its own or the bar's settings, has none).</summary>
+		private int HeadersHeight(int start, int end)
+		{
+			int height = 0;
+			for (int i = Math.Max(0, start); i < end; i++)
+			{
+				DefaultableBoolean visible = this.groups[i].Settings.HeaderVisible;
+				if ((visible == DefaultableBoolean.Default ? this.GroupSettings.HeaderVisible : visible) != DefaultableBoolean.False)
+					height += HeaderHeight;
+			}
+			return height;
 		}
 
 		/// <summary>Whether the style stacks the headers from the top (Listbar and the Toolbox styles).</summary>
@@ -388,13 +401,13 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			get
 			{
 				int count = this.groups.Count, selected = this.groups.IndexOf(this.SelectedGroup);
-				int fill = Math.Max(0, this.ClientSize.Height - count * HeaderHeight);
+				int fill = Math.Max(0, this.ClientSize.Height - this.HeadersHeight(0, count));
 				if (!this.IsStacked || selected < 0)
 					return new Rectangle(0, 0, this.ClientSize.Width, fill);
 				UltraExplorerBarGroup group = this.groups[selected];
 				int height = this.style == UltraExplorerBarStyle.Listbar ? fill
 					: group.HasContainer ? Math.Min(fill, group.Settings.ContainerHeight > 0 ? group.Settings.ContainerHeight : fill * 2 / 3) : Math.Min(fill, group.Items.Count * ItemHeight + 8);
-				return new Rectangle(0, (selected + 1) * HeaderHeight, this.ClientSize.Width, height);
+				return new Rectangle(0, this.HeadersHeight(0, selected + 1), this.ClientSize.Width, height);
 			}
 		}
 
@@ -422,6 +435,8 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			for (int i = 0; i < this.groups.Count; i++)
 			{
 				Rectangle header = this.GetHeaderBounds(i);
+				if (header.Height == 0)
+					continue;
 				UltraExplorerBarGroup group = this.groups[i];
 				e.Graphics.FillRectangle(group == this.SelectedGroup ? SystemBrushes.ControlDark : SystemBrushes.Control, header);
 				e.Graphics.DrawRectangle(SystemPens.ControlDarkDark, header.X, header.Y, header.Width - 1, header.Height - 1);

@@ -62,7 +62,7 @@ namespace Infragistics.Win.UltraWinGanttView
 			this.page = 0;
 		}
 
-		// The project's tasks, child tasks below their parent (only when all tasks are expanded).
+		// The project's tasks, child tasks below their parent where it is expanded (all of them with ExpandAllTasks).
 		private void AddTasks(TasksCollection tasks, Project project, int level)
 		{
 			foreach (Task task in tasks)
@@ -70,7 +70,7 @@ namespace Infragistics.Win.UltraWinGanttView
 				if (project != null && task.Project != project)
 					continue;
 				this.lines.Add(new string(' ', level * 4) + task.Name + "   " + task.StartDateTime.ToShortDateString() + " - " + task.EndDateTime.ToShortDateString());
-				if (this.ExpandAllTasks)
+				if (this.ExpandAllTasks || task.Expanded)
 					this.AddTasks(task.Tasks, null, level + 1);
 			}
 		}

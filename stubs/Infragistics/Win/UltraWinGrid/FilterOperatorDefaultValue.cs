@@ -3,9 +3,9 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public enum FilterOperatorDefaultValue
 	{
+		Default,
 		Equals,
 		Contains,
 		StartsWith,
-		Default,
 	}
 }

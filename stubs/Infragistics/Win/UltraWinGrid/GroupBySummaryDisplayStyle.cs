@@ -3,6 +3,7 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public enum GroupBySummaryDisplayStyle
 	{
+		Default,
 		Text,
 		SummaryCells,
 		SummaryCellsAlwaysBelowDescription

@@ -97,7 +97,7 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			int left = this.GroupByRowLeft(row);
 			GroupByRowUIElement element = new GroupByRowUIElement(this.displayLayout.UIElement, row);
-			element.Rect = new Rectangle(left, y, Math.Max(0, this.ClientSize.Width - left), this.LineHeight);
+			element.Rect = new Rectangle(left, y, Math.Max(0, this.ClientSize.Width - left), this.GroupByRowLineCount(row) * this.LineHeight);
 			if (this.CreationFilter == null || !this.CreationFilter.BeforeCreateChildElements(element))
 			{
 				int indent = row.Band.IndentationGroupByRowExpansionIndicator >= 0 ? row.Band.IndentationGroupByRowExpansionIndicator : 3;
@@ -110,8 +110,9 @@ namespace Infragistics.Win.UltraWinGrid
 					element.ChildElements.Add(indicator);
 					textLeft = indicator.Rect.Right + 5;
 				}
-				TextUIElement text = new TextUIElement(element, row.DescriptionWithSummaries);
-				text.Rect = new Rectangle(textLeft, y, Math.Max(0, element.Rect.Right - textLeft), this.LineHeight);
+				// Summaries shown as cells (DrawGroupBySummaryCells) leave the description alone.
+				TextUIElement text = new TextUIElement(element, row.Band.GroupBySummaryDisplayStyleResolved == GroupBySummaryDisplayStyle.Text ? row.DescriptionWithSummaries : row.Description);
+				text.Rect = new Rectangle(textLeft, y, Math.Max(0, this.GroupByDescriptionRight(row, y, element.Rect.Right) - textLeft), this.LineHeight);
 				element.ChildElements.Add(text);
 			}
 			if (this.CreationFilter != null)
@@ -178,6 +179,7 @@ namespace Infragistics.Win.UltraWinGrid
 				else
 					child.DrawElement(graphics);
 			}
+			this.DrawGroupBySummaryCells(graphics, row, y);
 			return true;
 		}
 

@@ -228,6 +228,14 @@ namespace Infragistics.Win.UltraWinGrid
 				lines.Add(new AutoPreviewLine(row));
 		}
 
+		/// <summary>The row whose preview line is at the point (null: no preview line there).</summary>
+		private UltraGridRow PreviewRowAt(Point point)
+		{
+			int y;
+			AutoPreviewLine preview = this.GetLineAt(point, out y) as AutoPreviewLine;
+			return preview != null && point.X >= this.RowIndent(preview.Row.Band) + this.RowSelectorWidth(preview.Row.Band) ? preview.Row : null;
+		}
+
 		/// <summary>A row's preview text: its band's AutoPreviewField cell's text, else (no such field) the row's Description.</summary>
 		internal static string AutoPreviewText(UltraGridRow row)
 		{

@@ -76,10 +76,10 @@ namespace Infragistics.Win.UltraWinGrid
 			return keys;
 		}
 
-		/// <summary>Where the layout's click selects rows, the row a key or a card click makes active is selected as a click on it with those modifier keys selects it.</summary>
+		/// <summary>Where the layout's click selects rows, or with Shift while rows are selected (as by a row selector click), the row a key or a card click makes active is selected as a click on it with those modifier keys selects it.</summary>
 		private void SelectRowOnClick(UltraGridRow row, Keys keys)
 		{
-			if (this.displayLayout.Override.CellClickAction == CellClickAction.RowSelect)
+			if (this.displayLayout.Override.CellClickAction == CellClickAction.RowSelect || ((keys & Keys.Shift) != 0 && this.selected.Rows.Count > 0))
 				this.SelectRowByClick(row, keys);
 		}
 

@@ -21,7 +21,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private LineSpace[] lineSpaces = new LineSpace[0];
 		private int[] spaceTops = new int[1];
 		private int[] lineTops = new int[0];
-		/// <summary>Each line's height: a row's RowHeight, a line for the others.</summary>
+		/// <summary>Each line's height: a row's RowHeight, a group-by row's lines, a line for the others.</summary>
 		private int[] lineHeights = new int[0];
 		private int fixedBottomStart;
 
@@ -48,7 +48,7 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.fixedBottomStart < this.lineTops.Length && this.LinesHeight > this.RowsAreaHeight ? this.LinesHeight - this.spaceTops[this.fixedBottomStart] : 0; }
 		}
 
-		/// <summary>Lays the lines out: each line LineHeight high (a row its RowHeight) with its spacing and separators; and finds the top band's fixed rows that stay at the bottom.</summary>
+		/// <summary>Lays the lines out: each line LineHeight high (a row its RowHeight, a group-by row its lines) with its spacing and separators; and finds the top band's fixed rows that stay at the bottom.</summary>
 		private void LayOutLines(List<object> lines)
 		{
 			this.lineSpaces = new LineSpace[lines.Count];
@@ -61,7 +61,7 @@ namespace Infragistics.Win.UltraWinGrid
 				this.lineTops[i] = this.spaceTops[i] + this.lineSpaces[i].Before;
 				UltraGridRow row = lines[i] as UltraGridRow;
 				if (row == null || !this.rowHeights.TryGetValue(row, out this.lineHeights[i]))
-					this.lineHeights[i] = this.lineHeight;
+					this.lineHeights[i] = row is UltraGridGroupByRow ? this.GroupByRowLineCount((UltraGridGroupByRow)row) * this.lineHeight : this.lineHeight;
 				this.spaceTops[i + 1] = this.lineTops[i] + this.lineHeights[i] + this.lineSpaces[i].After;
 			}
 			// The top band's fixed rows on the bottom stay in view there, with the add row and the summaries below them.
@@ -83,11 +83,11 @@ namespace Infragistics.Win.UltraWinGrid
 			RowsCollection captionRows = line as RowsCollection;
 			List<SummaryValue> summaries = line as List<SummaryValue>;
 			RowsCollection rows = row != null ? row.ParentCollection : captionRows ?? (summaries != null && summaries.Count > 0 ? summaries[0].ParentRows : null);
-			// A data row has its own RowSpacingBefore/After round it; one that is neither the add row nor fixed no other space.
+			// A data row has its RowSpacingBefore/After round it (its own, else the band's or the layout's); one that is neither the add row nor fixed no other space.
 			if (row != null && row.ListObject != null && !(row is UltraGridGroupByRow))
 			{
-				space.Before = Math.Max(0, row.RowSpacingBefore);
-				space.After = Math.Max(0, row.RowSpacingAfter);
+				space.Before = row.RowSpacingBeforeResolved;
+				space.After = row.RowSpacingAfterResolved;
 			}
 			if (rows == null || rows.Band == null || row is UltraGridGroupByRow || (row != null && row.ListObject != null && row != rows.AddRow && !this.IsFixed(row)))
 				return space;

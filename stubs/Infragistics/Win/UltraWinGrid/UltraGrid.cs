@@ -90,7 +90,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private UltraGridCell lastCellDown;
 		private int lastCellDownTime;
 
-		/// <summary>A double click on a cell raises DoubleClickCell and DoubleClickRow (cell area), on a row selector DoubleClickRow (row selector area), on a column header DoubleClickHeader; on a row of a band that has a row edit template shown on a double click it shows the template for the row.</summary>
+		/// <summary>A double click on a cell raises DoubleClickCell and DoubleClickRow (cell area), on a row selector DoubleClickRow (row selector area), on a row's preview line DoubleClickRow (preview area), on a column header DoubleClickHeader; on a row of a band that has a row edit template shown on a double click it shows the template for the row.</summary>
 		protected override void OnMouseDoubleClick(MouseEventArgs e)
 		{
 			base.OnMouseDoubleClick(e);
@@ -102,6 +102,9 @@ namespace Infragistics.Win.UltraWinGrid
 			UltraGridRow selectorRow = cell == null && e.Button == MouseButtons.Left ? this.RowSelectorAt(e.Location) : null;
 			if (selectorRow != null && this.DoubleClickRow != null)
 				this.DoubleClickRow(this, new DoubleClickRowEventArgs { Row = selectorRow, RowArea = RowArea.RowSelectorArea });
+			UltraGridRow previewRow = cell == null && selectorRow == null && e.Button == MouseButtons.Left ? this.PreviewRowAt(e.Location) : null;
+			if (previewRow != null && this.DoubleClickRow != null)
+				this.DoubleClickRow(this, new DoubleClickRowEventArgs { Row = previewRow, RowArea = RowArea.PreviewArea });
 			HeaderBase header = cell == null && selectorRow == null && e.Button == MouseButtons.Left ? this.HeaderAt(e.Location) : null;
 			if (header != null && this.DoubleClickHeader != null)
 				this.DoubleClickHeader(this, new DoubleClickHeaderEventArgs { Header = header });
@@ -507,6 +510,9 @@ namespace Infragistics.Win.UltraWinGrid
 						listAccessors.CopyTo(childAccessors, 0);
 					childAccessors[childAccessors.Length - 1] = property;
 					this.AddColumns(childBand, childAccessors);
+					// The designer's column for the child list is its chaptered column.
+					if (band.Columns.Exists(property.Name) && band.Columns[property.Name].IsDesignerColumn)
+						band.Columns[property.Name].Property = property;
 				}
 				else if (band.Columns.Exists(property.Name) && band.Columns[property.Name].IsDesignerColumn)
 					band.Columns[property.Name].Property = property;
@@ -1567,14 +1573,11 @@ namespace Infragistics.Win.UltraWinGrid
 					continue;
 				UltraGridRow row = lines[i] as UltraGridRow;
 				UltraGridBand band = captionRows != null ? captionRows.Band : row.Band;
-				// The active row (where active appearances are on) and the selected rows are highlighted in the active row appearance's
-				// colours, else the system's; the filter row and the add row have a tinted background, rows a filter leaves out grey text.
+				// The active row (where active appearances are on), the selected rows and the selected cells are highlighted in their
+				// appearances' colours (SelectionColor); the filter row and the add row have a tinted background, rows a filter leaves out grey text.
 				// Where a click selects cells, the active row isn't highlighted (its selected cells are).
 				CellClickAction bandClick = this.GetCellClickAction(band);
 				bool rowActive = row != null && row.ListObject != null && ((row == this.ActiveRow && this.displayLayout.Override.ActiveAppearancesEnabled != DefaultableBoolean.False && bandClick != CellClickAction.CellSelect) || this.selected.Rows.Contains(row));
-				Appearance activeAppearance = this.displayLayout.Override.ActiveRowAppearance;
-				Color highlightBack = activeAppearance != null && !activeAppearance.BackColor.IsEmpty ? activeAppearance.BackColor : SystemColors.Highlight;
-				Color highlightFore = activeAppearance != null && !activeAppearance.ForeColor.IsEmpty ? activeAppearance.ForeColor : SystemColors.HighlightText;
 				bool filterRow = row != null && IsFilterRow(row);
 				Color filterBack = this.displayLayout.Override.FilterRowAppearance.BackColor;
 				if (row != null && row.ListObject == null)
@@ -1706,7 +1709,7 @@ namespace Infragistics.Win.UltraWinGrid
 					// The column's value-based appearance for the cell's back and text colours (a highlighted cell takes neither).
 					Appearance valueAppearance = highlighted ? null : ValueBasedAppearance(cell);
 					// The cell's own appearance's BackColorAlpha and ForegroundAlpha fade its back colour and text (blinking, pulsing).
-					Color cellBack = CellAlphaColor(cell, a => a.BackColorAlpha, highlighted ? (rowActive ? highlightBack : SystemColors.Highlight) : this.CellBackColor(cell, valueAppearance));
+					Color cellBack = CellAlphaColor(cell, a => a.BackColorAlpha, highlighted ? this.SelectionColor(cell, rowActive, true) : this.CellBackColor(cell, valueAppearance));
 					if (!cellBack.IsEmpty)
 						using (Brush back = new SolidBrush(cellBack))
 							e.Graphics.FillRectangle(back, cellBounds);
@@ -1722,7 +1725,7 @@ namespace Infragistics.Win.UltraWinGrid
 					Infragistics.Win.UltraWinEditors.UltraOptionSet optionSet = filterRow ? null : OptionSetOf(bounds.Key);
 					if (optionSet != null)
 					{
-						this.DrawOptionSet(e.Graphics, optionSet, cellBounds, this.WholeCellBounds(bounds.Key, cellBounds), cell.Value, highlighted ? (rowActive ? highlightFore : SystemColors.HighlightText) : this.ForeColor);
+						this.DrawOptionSet(e.Graphics, optionSet, cellBounds, this.WholeCellBounds(bounds.Key, cellBounds), cell.Value, highlighted ? this.SelectionColor(cell, rowActive, false) : this.ForeColor);
 						continue;
 					}
 					if (!filterRow && bounds.Key.Style != ColumnStyle.Button && cell.EditorResolved is CheckEditor)
@@ -1811,7 +1814,7 @@ namespace Infragistics.Win.UltraWinGrid
 					HAlign align = new[] { cell.HasAppearance ? cell.Appearance : null, bounds.Key.HasCellAppearance ? bounds.Key.CellAppearance : null, band.Override.CellAppearance, this.displayLayout.Override.CellAppearance }
 						.Select(a => a == null ? HAlign.Default : a.TextHAlign).FirstOrDefault(a => a != HAlign.Default);
 					TextFormatFlags alignFlags = align == HAlign.Right ? TextFormatFlags.Right : align == HAlign.Center ? TextFormatFlags.HorizontalCenter : TextFormatFlags.Left;
-					TextRenderer.DrawText(e.Graphics, cell.Text, cellFont ?? this.Font, textBounds, CellAlphaColor(cell, a => a.ForegroundAlpha, this.FilteredCellTextColor(e.Graphics, cell, textBounds, highlighted ? (rowActive ? highlightFore : SystemColors.HighlightText) : fore)), (cellBounds.Height > this.LineHeight && bounds.Key.CellMultiLineResolved == DefaultableBoolean.True ? (flags & ~TextFormatFlags.SingleLine) | TextFormatFlags.WordBreak : flags) | alignFlags);
+					TextRenderer.DrawText(e.Graphics, cell.Text, cellFont ?? this.Font, textBounds, CellAlphaColor(cell, a => a.ForegroundAlpha, this.FilteredCellTextColor(e.Graphics, cell, textBounds, highlighted ? this.SelectionColor(cell, rowActive, false) : fore)), (cellBounds.Height > this.LineHeight && bounds.Key.CellMultiLineResolved == DefaultableBoolean.True ? (flags & ~TextFormatFlags.SingleLine) | TextFormatFlags.WordBreak : flags) | alignFlags);
 					if (inError)
 						DrawDataErrorMark(e.Graphics, cellBounds);
 				}
@@ -1831,7 +1834,7 @@ namespace Infragistics.Win.UltraWinGrid
 			this.UpdateVerticalScrollBar(this.LinesHeight);
 		}
 
-		/// <summary>With no data source, no rows in it, or no row shown, draws the message enabled for that case (its text and image in its appearance) below the lines.</summary>
+		/// <summary>With no data source, no rows in it, or no row shown, draws the message enabled for that case below the lines: its area in its appearance's back colour and background picture, its image, its text in its font and colour.</summary>
 		private void DrawEmptyMessage(Graphics graphics, int top)
 		{
 			UltraGridOverride o = this.displayLayout.Override;
@@ -1862,14 +1865,16 @@ namespace Infragistics.Win.UltraWinGrid
 			if (enabled != DefaultableBoolean.True)
 				return;
 			Rectangle area = new Rectangle(0, Math.Max(0, top), this.ClientSize.Width, Math.Max(0, this.ClientSize.Height - Math.Max(0, top)));
+			AppearancePainting.FillBackground(graphics, area, appearance);
 			Image image = appearance.Image as Image;
 			if (image != null)
 			{
 				graphics.DrawImage(image, area.X + (area.Width - image.Width) / 2, area.Y + area.Height / 2 - image.Height - 4, image.Width, image.Height);
 				area = new Rectangle(area.X, area.Y + area.Height / 2, area.Width, area.Height / 2);
 			}
-			TextRenderer.DrawText(graphics, text ?? string.Empty, this.Font, area, appearance.ForeColor.IsEmpty ? SystemColors.GrayText : appearance.ForeColor,
-				TextFormatFlags.HorizontalCenter | (image != null ? TextFormatFlags.Top : TextFormatFlags.VerticalCenter) | TextFormatFlags.WordBreak | TextFormatFlags.NoPrefix);
+			using (Font font = AppearancePainting.CreateFont(this.Font, appearance.FontData))
+				TextRenderer.DrawText(graphics, text ?? string.Empty, font ?? this.Font, area, appearance.ForeColor.IsEmpty ? SystemColors.GrayText : appearance.ForeColor,
+					TextFormatFlags.HorizontalCenter | (image != null ? TextFormatFlags.Top : TextFormatFlags.VerticalCenter) | TextFormatFlags.WordBreak | TextFormatFlags.NoPrefix);
 		}
 
 		/// <summary>A cell's button face in the band's, else the layout's ButtonStyle (Default: the system's button).</summary>
@@ -2039,7 +2044,7 @@ namespace Infragistics.Win.UltraWinGrid
 				if (hosting != null && hosting.EditingControl != null && !IsFilterRow(cell.Row) && hostBounds.HasValue)
 				{
 					this.EndCellEdit(true);
-					hosting.EditCell(this, hostBounds.Value, cell);
+					hosting.EditCell(this, hostBounds.Value, cell, e.Location);
 					this.Invalidate();
 					base.OnMouseDown(e);
 					return;
@@ -2813,19 +2818,19 @@ namespace Infragistics.Win.UltraWinGrid
 			return row;
 		}
 
-		/// <summary>The operator a filter row cell applies: the column's, the band's or the layout's default; where none is set, starts-with for text and equals for other types.</summary>
+		/// <summary>The operator a filter row cell applies: the column's, the band's or the layout's default; where none is set, equals for date and Boolean columns, starts-with for others.</summary>
 		private FilterComparisionOperator GetFilterRowOperator(UltraGridColumn column)
 		{
 			FilterOperatorDefaultValue value = column.FilterOperatorDefaultValue;
-			if (value == FilterOperatorDefaultValue.Equals || value == FilterOperatorDefaultValue.Default)
+			if (value == FilterOperatorDefaultValue.Default)
 				value = this.BandOverride(column.Band).FilterOperatorDefaultValue;
-			if (value == FilterOperatorDefaultValue.Equals || value == FilterOperatorDefaultValue.Default)
+			if (value == FilterOperatorDefaultValue.Default)
 				value = this.displayLayout.Override.FilterOperatorDefaultValue;
 			if (value == FilterOperatorDefaultValue.Contains)
 				return FilterComparisionOperator.Contains;
-			if (value == FilterOperatorDefaultValue.StartsWith || column.DataType == typeof(string))
-				return FilterComparisionOperator.StartsWith;
-			return FilterComparisionOperator.Equals;
+			if (value == FilterOperatorDefaultValue.Equals || (value == FilterOperatorDefaultValue.Default && (column.DataType == typeof(DateTime) || column.DataType == typeof(bool))))
+				return FilterComparisionOperator.Equals;
+			return FilterComparisionOperator.StartsWith;
 		}
 
 		/// <summary>Sets the column's filter (the band's, or that of the given rows where they are filtered apart) to one condition (none for a null operand; the operand itself where it is a FilterCondition, its conditions where a ColumnFilter; more, or-ed, for orOperands) after BeforeRowFilterChanged, which can cancel, then raises AfterRowFilterChanged; rows the filters leave out are hidden, or shown in the filter appearances (PaintFilteredCell).</summary>
@@ -2858,7 +2863,7 @@ namespace Infragistics.Win.UltraWinGrid
 			this.Invalidate();
 		}
 
-		/// <summary>A header's filter button drops down "(All)", "(Custom)", "(Blanks)", "(NonBlanks)" and the column's distinct values in the band's rows (in the header's own rows where they are filtered apart), as BeforeRowFilterDropDownPopulate leaves them; picking one filters on it.</summary>
+		/// <summary>A header's filter button drops down "(All)", "(Custom)", "(Blanks)", "(NonBlanks)" and the column's distinct values in the band's rows (in the header's own rows where they are filtered apart, none where BeforeRowFilterDropDownPopulate's handler set Handled), as that handler leaves them; picking one filters on it.</summary>
 		private void ShowFilterDropDown(UltraGridColumn column, Rectangle header)
 		{
 			int lineY;
@@ -2866,7 +2871,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (this.ShowFilterProviderMenu(column, header, scope))
 				return;
 			bool apart = scope != null && this.ColumnFiltersOf(scope) != column.Band.ColumnFilters;
-			// The list (All), (Custom), (Blanks), (NonBlanks) and the values in order goes to BeforeRowFilterDropDownPopulate, whose handler can change it.
+			// The list (All), (Custom), (Blanks), (NonBlanks) goes to BeforeRowFilterDropDownPopulate, whose handler can change it; the values in order join it unless it set Handled.
 			ValueList list = new ValueList();
 			ValueListItem all = list.ValueListItems.Add(null, "(All)");
 			ValueListItem custom = list.ValueListItems.Add(DBNull.Value, "(Custom)");
@@ -2883,13 +2888,18 @@ namespace Infragistics.Win.UltraWinGrid
 				if (values.Count == 1000)
 					break;
 			}
-			foreach (KeyValuePair<string, object> value in values.OrderBy(v => v.Value, Comparer<object>.Create(FilterCondition.Compare)))
-				list.ValueListItems.Add(value.Value, value.Key);
 			BeforeRowFilterDropDownPopulateEventArgs populate = new BeforeRowFilterDropDownPopulateEventArgs { Column = column, ValueList = list };
 			if (this.BeforeRowFilterDropDownPopulate != null)
 				this.BeforeRowFilterDropDownPopulate(this, populate);
 			if (populate.Cancel)
 				return;
+			// A handler that set Handled filled the list itself: the column's values are left out. Else they follow the special items left, before the handler's own.
+			if (!populate.Handled)
+			{
+				int at = list.ValueListItems.Cast<ValueListItem>().TakeWhile(i => i == all || i == custom || i == blanks || i == nonBlanks).Count();
+				foreach (KeyValuePair<string, object> value in values.OrderBy(v => v.Value, Comparer<object>.Create(FilterCondition.Compare)))
+					list.ValueListItems.Insert(at++, value.Value, value.Key);
+			}
 			// The items show in a list of at most twenty lines that scrolls; a click on one, or Enter, filters on it.
 			// The list takes the keyboard, so the drop-down is disposed only when the next one opens (Mono's loop still reads it after it closes).
 			if (this.filterDropDown != null)

@@ -180,9 +180,17 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
+		/// <summary>The band's setting, else the layout's; Text when neither sets one.</summary>
 		public GroupBySummaryDisplayStyle GroupBySummaryDisplayStyleResolved
 		{
-			get { return GroupBySummaryDisplayStyle.Text; }
+			get
+			{
+				if (this.Override.GroupBySummaryDisplayStyle != GroupBySummaryDisplayStyle.Default)
+					return this.Override.GroupBySummaryDisplayStyle;
+				if (this.Layout != null && this.Layout.Override.GroupBySummaryDisplayStyle != GroupBySummaryDisplayStyle.Default)
+					return this.Layout.Override.GroupBySummaryDisplayStyle;
+				return GroupBySummaryDisplayStyle.Text;
+			}
 		}
 
 		/// <summary>The indent of a group-by row under another, in pixels: the band's setting, 20 when unset (-1).</summary>
@@ -301,7 +309,10 @@ namespace Infragistics.Win.UltraWinGrid
 
 		private int visiblePosition = -1;
 
-		/// <summary>The band's place among its sibling bands (by default its place in the bands collection); a change raises the grid's PropertyChanged and redraws it.</summary>
+		/// <summary>
+		/// The band's place among its sibling bands (by default its place in the bands collection); a change raises the grid's PropertyChanged and redraws it.
+		/// Setting it moves the band to that place (the last one at most); its siblings close up around it and take the places they then stand at.
+		/// </summary>
 		public int VisiblePosition
 		{
 			get
@@ -321,8 +332,28 @@ namespace Infragistics.Win.UltraWinGrid
 			set
 			{
 				this.visiblePosition = value;
+				System.Collections.Generic.List<UltraGridBand> moved = new System.Collections.Generic.List<UltraGridBand>();
+				if (this.Layout != null)
+				{
+					System.Collections.Generic.List<UltraGridBand> siblings = System.Linq.Enumerable.ToList(System.Linq.Enumerable.Where(this.Layout.SortedBands, b => b != this && b.ParentBand == this.ParentBand));
+					siblings.Insert(System.Math.Max(0, System.Math.Min(value, siblings.Count)), this);
+					for (int i = 0; i < siblings.Count; i++)
+					{
+						if (siblings[i] != this && siblings[i].VisiblePosition != i)
+							moved.Add(siblings[i]);
+						siblings[i].visiblePosition = i;
+					}
+				}
 				this.OnVisiblePositionChanged();
+				foreach (UltraGridBand other in moved)
+					other.OnVisiblePositionChanged();
 			}
+		}
+
+		/// <summary>Whether the band was given its place rather than taking its default one.</summary>
+		internal bool VisiblePositionSet
+		{
+			get { return this.visiblePosition >= 0; }
 		}
 
 		/// <summary>Puts the band back at its default place.</summary>

@@ -128,10 +128,13 @@ namespace Infragistics.Win.UltraWinGrid
 
 		public bool IsInEditMode { get; private set; }
 
+		/// <summary>Puts the cell in edit mode: in a shown grid it gets its edit control, as a click gives it.</summary>
 		public bool EnterEditMode()
 		{
 			if (!this.CanEnterEditMode)
 				return false;
+			if (this.Row.Grid != null && this.Row.Grid.BeginCellEdit(this, null))
+				return true;
 			this.IsInEditMode = true;
 			return true;
 		}

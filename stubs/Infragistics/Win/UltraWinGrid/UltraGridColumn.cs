@@ -79,7 +79,9 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The field of the list objects this column shows (null for an unbound column).</summary>
 		internal PropertyDescriptor Property { get; set; }
 
-		public bool Hidden { get; set; }
+		/// <summary>A chaptered column is never shown.</summary>
+		public bool Hidden { get { return this.hidden || this.IsChaptered; } set { this.hidden = value; } }
+		private bool hidden;
 		/// <summary>Whether the column hides while its group is collapsed (on unless set off).</summary>
 		public bool HiddenWhenParentGroupCollapsed { get; set; } = true;
 		public bool LockedWidth { get; set; }
@@ -257,10 +259,10 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.CellMultiLine == DefaultableBoolean.True ? DefaultableBoolean.True : DefaultableBoolean.False; }
 		}
 
-		/// <summary>Columns here hold field values; child lists are bands of their own.</summary>
+		/// <summary>Whether the column's field holds a child list (shown as a band of its own, not as a column).</summary>
 		public bool IsChaptered
 		{
-			get { return false; }
+			get { return this.Property != null && typeof(System.Collections.IList).IsAssignableFrom(this.Property.PropertyType) && !this.Property.PropertyType.IsArray; }
 		}
 
 		public RowLayoutColumnInfo RowLayoutColumnInfo { get { return this.rowLayoutColumnInfo ?? (this.rowLayoutColumnInfo = new RowLayoutColumnInfo()); } }

@@ -20,6 +20,7 @@ namespace Infragistics.Win.UltraWinGrid
 			this.bands.Layout = this;
 			this.@override.Layout = this;
 			this.bands.Add(new UltraGridBand());
+			this.NoDataSourceMessageAppearance = new Appearance();
 		}
 
 		/// <summary>ResizeAllColumns fits the columns to the grid, ExtendLastColumn widens the last one to its edge (a change shows at once); leaving ResizeAllColumns keeps the widths it gave the columns.</summary>
@@ -65,8 +66,8 @@ namespace Infragistics.Win.UltraWinGrid
 			foreach (UltraGridBand band in this.bands)
 				if (band.ParentBand == parent)
 					children.Add(band);
-			// A stable sort: siblings of the same position keep the collection's order.
-			children = System.Linq.Enumerable.ToList(System.Linq.Enumerable.OrderBy(children, b => b.VisiblePosition));
+			// Of siblings at the same position, one given that place comes before one that only defaults to it; others keep the collection's order.
+			children = System.Linq.Enumerable.ToList(System.Linq.Enumerable.ThenBy(System.Linq.Enumerable.OrderBy(children, b => b.VisiblePosition), b => !b.VisiblePositionSet));
 			foreach (UltraGridBand band in children)
 			{
 				sorted.Add(band);
@@ -439,7 +440,13 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			info.AddValue("Key", this.Key);
 		}
-		public Appearance NoDataSourceMessageAppearance { get; set; } = new Appearance();
+		/// <summary>A change to its settings draws the grid again.</summary>
+		public Appearance NoDataSourceMessageAppearance
+		{
+			get { return this.noDataSourceMessageAppearance; }
+			set { this.noDataSourceMessageAppearance = value; value.Changed += (sender, e) => { if (this.Grid != null) this.Grid.Invalidate(); }; }
+		}
+		private Appearance noDataSourceMessageAppearance;
 		public DefaultableBoolean NoDataSourceMessageEnabled { get; set; }
 		public string NoDataSourceMessageText { get { return this.noDataSourceMessageText; } set { this.noDataSourceMessageText = value; if (this.Grid != null) this.Grid.Invalidate(); } }
 		private string noDataSourceMessageText;

@@ -7,7 +7,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public SummaryDisplayAreas SummaryDisplayArea { get { return this.summaryDisplayArea; } set { this.summaryDisplayArea = value; this.Repaint(); } }
 		private SummaryDisplayAreas summaryDisplayArea;
 		public Appearance GroupBySummaryValueAppearance { get; set; } = new Appearance();
-		public GroupBySummaryDisplayStyle GroupBySummaryDisplayStyle { get; set; }
+		public GroupBySummaryDisplayStyle GroupBySummaryDisplayStyle { get { return this.groupBySummaryDisplayStyle; } set { this.groupBySummaryDisplayStyle = value; this.Repaint(); } }
+		private GroupBySummaryDisplayStyle groupBySummaryDisplayStyle;
 		public int SummaryFooterSpacingBefore { get { return this.summaryFooterSpacingBefore; } set { this.summaryFooterSpacingBefore = value; this.Repaint(); } }
 		private int summaryFooterSpacingBefore;
 		public int SummaryFooterSpacingAfter { get { return this.summaryFooterSpacingAfter; } set { this.summaryFooterSpacingAfter = value; this.Repaint(); } }
@@ -104,9 +105,13 @@ namespace Infragistics.Win.UltraWinGrid
 			this.RowAppearance = new Appearance();
 			this.CellAppearance = new Appearance();
 			this.HeaderAppearance = new Appearance();
+			this.SelectedRowAppearance = new Appearance();
+			this.SelectedCellAppearance = new Appearance();
+			this.NoVisibleRowsMessageAppearance = new Appearance();
+			this.NoRowsInDataSourceMessageAppearance = new Appearance();
 		}
 
-		/// <summary>The row, cell and header appearances draw the grid again as their colours change (as a property grid sets them).</summary>
+		/// <summary>The row, cell, header, selected and empty message appearances draw the grid again as their colours change (as a property grid sets them).</summary>
 		private Appearance Watched(Appearance appearance)
 		{
 			if (appearance != null)
@@ -172,14 +177,17 @@ namespace Infragistics.Win.UltraWinGrid
 			set { this.rowAlternateAppearance = value; }
 		}
 		private Appearance rowAlternateAppearance;
-		public int RowSpacingAfter { get; set; }
-		public int RowSpacingBefore { get; set; }
+		public int RowSpacingAfter { get { return this.rowSpacingAfter; } set { this.rowSpacingAfter = value; this.Repaint(); } }
+		private int rowSpacingAfter;
+		public int RowSpacingBefore { get { return this.rowSpacingBefore; } set { this.rowSpacingBefore = value; this.Repaint(); } }
+		private int rowSpacingBefore;
 		/// <summary>Whether rows show selectors (Default: shown unless the layout's setting says otherwise); a change draws the grid again.</summary>
 		public DefaultableBoolean RowSelectors { get { return this.rowSelectors; } set { this.rowSelectors = value; this.Repaint(); } }
 		private DefaultableBoolean rowSelectors;
 		public Appearance TemplateAddRowAppearance { get; set; } = new Appearance();
 		public Appearance AddRowCellAppearance { get; set; } = new Appearance();
-		public Appearance SelectedCellAppearance { get; set; } = new Appearance();
+		public Appearance SelectedCellAppearance { get { return this.selectedCellAppearance; } set { this.selectedCellAppearance = this.Watched(value); } }
+		private Appearance selectedCellAppearance;
 		public ShowExpansionIndicator ExpansionIndicator { get { return this.expansionIndicator; } set { this.expansionIndicator = value; this.Repaint(); } }
 		private ShowExpansionIndicator expansionIndicator;
 		public DefaultableBoolean AllowDelete { get; set; }
@@ -245,7 +253,8 @@ namespace Infragistics.Win.UltraWinGrid
 			this.CellSpacing = 0;
 		}
 		public Appearance AddRowAppearance { get; set; } = new Appearance();
-		public Appearance SelectedRowAppearance { get; set; } = new Appearance();
+		public Appearance SelectedRowAppearance { get { return this.selectedRowAppearance; } set { this.selectedRowAppearance = this.Watched(value); } }
+		private Appearance selectedRowAppearance;
 		public Appearance RowSelectorAppearance { get; set; } = new Appearance();
 		public Appearance RowPreviewAppearance { get; set; } = new Appearance();
 		public Appearance SummaryFooterAppearance { get; set; } = new Appearance();
@@ -253,8 +262,10 @@ namespace Infragistics.Win.UltraWinGrid
 		public Appearance DataErrorRowSelectorAppearance { get; set; } = new Appearance();
 		public Appearance TemplateAddRowPromptAppearance { get; set; } = new Appearance();
 		public Appearance SpecialRowSeparatorAppearance { get; set; } = new Appearance();
-		public Appearance NoVisibleRowsMessageAppearance { get; set; } = new Appearance();
-		public Appearance NoRowsInDataSourceMessageAppearance { get; set; } = new Appearance();
+		public Appearance NoVisibleRowsMessageAppearance { get { return this.noVisibleRowsMessageAppearance; } set { this.noVisibleRowsMessageAppearance = this.Watched(value); } }
+		private Appearance noVisibleRowsMessageAppearance;
+		public Appearance NoRowsInDataSourceMessageAppearance { get { return this.noRowsInDataSourceMessageAppearance; } set { this.noRowsInDataSourceMessageAppearance = this.Watched(value); } }
+		private Appearance noRowsInDataSourceMessageAppearance;
 		public int RowSelectorWidth { get { return this.rowSelectorWidth; } set { this.rowSelectorWidth = value; this.Repaint(); } }
 		private int rowSelectorWidth;
 		public DefaultableBoolean SummaryFooterCaptionVisible { get; set; }

@@ -74,7 +74,7 @@ namespace Infragistics.Win.UltraWinGrid
 					all.Add(((UltraGridGroupByRow)this).Rows);
 				if (this.ListObject == null)
 					return all;
-				foreach (UltraGridBand childBand in System.Linq.Enumerable.OrderBy(System.Linq.Enumerable.Cast<UltraGridBand>(this.Grid.DisplayLayout.Bands), b => b.VisiblePosition))
+				foreach (UltraGridBand childBand in this.Grid.DisplayLayout.SortedBands)
 				{
 					if (childBand.ParentBand != this.Band)
 						continue;
@@ -259,9 +259,10 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		/// <summary>Deletes the row's item from the bound list.</summary>
+		/// <summary>Deletes the row's item from its list (a template add row has none: it isn't deleted).</summary>
 		public bool Delete(bool displayPrompt)
 		{
-			return this.Grid.DeleteRow(this);
+			return this.ListObject != null && this.Grid.DeleteRow(this);
 		}
 
 		/// <summary>The position of the row's item in its list (-1 when it is not in it).</summary>
@@ -362,8 +363,16 @@ namespace Infragistics.Win.UltraWinGrid
 
 		public Appearance Appearance { get { return this.appearance ?? (this.appearance = new Appearance()); } set { this.appearance = value; } }
 		private Appearance appearance;
-		public int RowSpacingBeforeResolved { get { return 0; } }
-		public int RowSpacingAfterResolved { get { return 0; } }
+		/// <summary>The row's own spacing above it where set, else its band's, else the layout's override setting.</summary>
+		public int RowSpacingBeforeResolved { get { return this.ResolveSpacing(this.RowSpacingBefore, o => o.RowSpacingBefore); } }
+		public int RowSpacingAfterResolved { get { return this.ResolveSpacing(this.RowSpacingAfter, o => o.RowSpacingAfter); } }
+
+		private int ResolveSpacing(int own, System.Func<UltraGridOverride, int> part)
+		{
+			if (own <= 0 && this.Band != null)
+				own = part(this.Band.Override) > 0 ? part(this.Band.Override) : this.Band.Layout != null ? part(this.Band.Layout.Override) : 0;
+			return System.Math.Max(0, own);
+		}
 		public int AutoPreviewHeight { get { return 0; } }
 
 		public UIElementBorderStyle BorderStyleCellResolved

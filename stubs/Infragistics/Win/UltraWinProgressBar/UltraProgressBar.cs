@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a progress bar with a label and a fill appearance (drawn plainly: the fill, left to right, right to left or bottom up, in the fill appearance's colour, gradient or image, and the label's text with its tokens replaced).
+// Stand-in for the vendor control library (not its code): a progress bar with a label and a fill appearance (drawn plainly: the fill, whole or in blocks, left to right, right to left or bottom up, in the fill appearance's colour, gradient or image, and the label's text with its tokens replaced).
 using System;
 using System.ComponentModel;
 using System.Drawing;
@@ -16,7 +16,14 @@ namespace Infragistics.Win.UltraWinProgressBar
 			this.ForeColor = SystemColors.ControlText;
 		}
 
-		public new ProgressBarStyle Style { get; set; }
+		private ProgressBarStyle style;
+
+		/// <summary>Continuous styles fill in one piece, Segmented and SegmentedPartial in blocks.</summary>
+		public new ProgressBarStyle Style
+		{
+			get { return this.style; }
+			set { this.style = value; this.Invalidate(); }
+		}
 
 		private Orientation orientation;
 		private bool textVisible = true;
@@ -111,6 +118,9 @@ namespace Infragistics.Win.UltraWinProgressBar
 				int width = (int)(bounds.Width * part);
 				fill = new Rectangle(this.RightToLeft == RightToLeft.Yes ? bounds.Right - width : bounds.X, bounds.Y, width, bounds.Height);
 			}
+			Region whole = g.Clip;
+			if (this.style == ProgressBarStyle.Segmented || this.style == ProgressBarStyle.SegmentedPartial)
+				fill = this.Segment(g, fill);
 			if (fill.Width > 0 && fill.Height > 0)
 			{
 				Appearance look = this.FillAppearance;
@@ -134,6 +144,7 @@ namespace Infragistics.Win.UltraWinProgressBar
 						g.FillRectangle(brush, fill);
 				}
 			}
+			g.Clip = whole;
 			if (!this.textVisible)
 				return;
 			TextFormatFlags flags = TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.WordBreak;
@@ -145,6 +156,30 @@ namespace Infragistics.Win.UltraWinProgressBar
 			g.IntersectClip(fill);
 			TextRenderer.DrawText(g, label, this.Font, bounds, this.FillAppearance.ForeColor.IsEmpty ? SystemColors.HighlightText : this.FillAppearance.ForeColor, flags);
 			g.Clip = clip;
+		}
+
+		/// <summary>Cuts the fill into blocks from the bar's start: clips the gaps out of g and, for Segmented, drops a last part block.</summary>
+		private Rectangle Segment(Graphics g, Rectangle fill)
+		{
+			bool vertical = this.orientation == Orientation.Vertical;
+			bool fromRight = !vertical && this.RightToLeft == RightToLeft.Yes;
+			int size = Math.Max(4, (vertical ? fill.Width : fill.Height) * 2 / 3), gap = 2, step = size + gap;
+			int length = vertical ? fill.Height : fill.Width;
+			if (this.style == ProgressBarStyle.Segmented)
+				length = Math.Max(0, (length + gap) / step * step - gap);
+			if (vertical)
+				fill = new Rectangle(fill.X, fill.Bottom - length, fill.Width, length);
+			else
+				fill = new Rectangle(fromRight ? fill.Right - length : fill.X, fill.Y, length, fill.Height);
+			g.SetClip(fill, System.Drawing.Drawing2D.CombineMode.Intersect);
+			for (int offset = size; offset < length; offset += step)
+			{
+				if (vertical)
+					g.ExcludeClip(new Rectangle(fill.X, fill.Bottom - offset - gap, fill.Width, gap));
+				else
+					g.ExcludeClip(new Rectangle(fromRight ? fill.Right - offset - gap : fill.X + offset, fill.Y, gap, fill.Height));
+			}
+			return fill;
 		}
 
 		void ISupportInitialize.BeginInit()

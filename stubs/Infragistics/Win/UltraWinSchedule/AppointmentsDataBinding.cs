@@ -9,7 +9,8 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	/// <summary>
 	/// Each row of the bound list becomes an appointment of the calendar (its member fields giving the subject, times,
-	/// owner ...), raising AppointmentDataInitialized; a row without valid times raises AppointmentDataError (what its handler mends on the appointment goes back to the row). The
+	/// owner ...), raising AppointmentDataInitialized; a row without valid times raises AppointmentDataError (what its handler mends on the appointment goes back to the row;
+	/// one left unmended keeps its appointment's last valid times and isn't asked about again while its times stay). The
 	/// appointments are made again when the binding, a member or the list changes (a series keeps its recurrence). The
 	/// other way round, an appointment added to the calendar adds a row (the list's AddNew), one removed removes its row,
 	/// and a change of a bound appointment's subject, description, times, all-day flag, owner or recurrence goes to its
@@ -23,6 +24,10 @@ namespace Infragistics.Win.UltraWinSchedule
 		private bool writing, binding;
 		/// <summary>Set while the list tells of a change.</summary>
 		private bool listChanging;
+		/// <summary>The data-error fixes to write to their rows once the list's change is over.</summary>
+		private readonly List<Action> fixes = new List<Action>();
+		/// <summary>The rows whose data error was declined, each with the start and end it had then (they are not asked about again).</summary>
+		private readonly Dictionary<object, Tuple<object, object>> declined = new Dictionary<object, Tuple<object, object>>();
 		private string subjectMember, descriptionMember, startDateTimeMember, endDateTimeMember, allDayEventMember, ownerKeyMember;
 
 		public Control BindingContextControl { get; set; }
@@ -81,6 +86,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 			if (this.writing)
 				return;
+			bool was = this.listChanging;
 			this.listChanging = true;
 			try
 			{
@@ -88,8 +94,21 @@ namespace Infragistics.Win.UltraWinSchedule
 			}
 			finally
 			{
-				this.listChanging = false;
+				this.listChanging = was;
+				if (!was && this.fixes.Count > 0 && System.Threading.SynchronizationContext.Current != null)
+					System.Threading.SynchronizationContext.Current.Post(state => this.WriteFixes(), null);
 			}
+		}
+
+		/// <summary>Writes the data-error fixes to their rows, unless the list tells of a change again (it posts them when that is over).</summary>
+		private void WriteFixes()
+		{
+			if (this.listChanging)
+				return;
+			Action[] pending = this.fixes.ToArray();
+			this.fixes.Clear();
+			foreach (Action fix in pending)
+				fix();
 		}
 
 		/// <summary>Writes the value (DBNull for none in a data row) to the member field of the bound appointment's row.</summary>
@@ -209,8 +228,10 @@ namespace Infragistics.Win.UltraWinSchedule
 			{
 				// The recurrence a row's series has (its field holds it) stays the series' when the appointments are made again.
 				Dictionary<object, AppointmentRecurrence> recurrences = new Dictionary<object, AppointmentRecurrence>();
+				Dictionary<object, Appointment> previous = new Dictionary<object, Appointment>();
 				foreach (Appointment appointment in this.bound)
 				{
+					previous[RowOf(appointment.BindingListObject)] = appointment;
 					if (appointment.Recurrence != null)
 						recurrences[RowOf(appointment.BindingListObject)] = appointment.Recurrence;
 					calendar.Appointments.Remove(appointment);
@@ -243,7 +264,22 @@ namespace Infragistics.Win.UltraWinSchedule
 					{
 						string subject = appointment.Subject;
 						DateTime startTime = appointment.StartDateTime, endTime = appointment.EndDateTime;
-						calendar.OnAppointmentDataError(new AppointmentDataErrorEventArgs(appointment, "The row at " + i + " has no valid start and end times."));
+						Tuple<object, object> times = Tuple.Create(start, end), declinedTimes;
+						if (!this.declined.TryGetValue(RowOf(row), out declinedTimes) || !declinedTimes.Equals(times))
+							calendar.OnAppointmentDataError(new AppointmentDataErrorEventArgs(appointment, "The row at " + i + " has no valid start and end times."));
+						// Declined (the handler fixed no time): the appointment keeps the times of the row's last valid values.
+						if (appointment.StartDateTime == startTime && appointment.EndDateTime == endTime)
+						{
+							Appointment old;
+							this.declined[RowOf(row)] = times;
+							if (previous.TryGetValue(RowOf(row), out old))
+							{
+								appointment.StartDateTime = old.StartDateTime;
+								appointment.EndDateTime = old.EndDateTime;
+								startTime = old.StartDateTime;
+								endTime = old.EndDateTime;
+							}
+						}
 						// What the handler fixed on the appointment goes to its row, so that failed data is not left in the list; while
 						// the list tells of a change (it takes no other then), once that is over.
 						Action fix = () =>
@@ -259,10 +295,12 @@ namespace Infragistics.Win.UltraWinSchedule
 							this.binding = was;
 						};
 						if (this.listChanging && System.Threading.SynchronizationContext.Current != null)
-							System.Threading.SynchronizationContext.Current.Post(state => { if (this.bound.Contains(appointment)) fix(); }, null);
+							this.fixes.Add(() => { if (this.bound.Contains(appointment)) fix(); });
 						else
 							fix();
 					}
+					else
+						this.declined.Remove(RowOf(row));
 					calendar.OnAppointmentDataInitialized(new AppointmentDataInitializedEventArgs(appointment));
 					calendar.Appointments.Add(appointment);
 					this.bound.Add(appointment);

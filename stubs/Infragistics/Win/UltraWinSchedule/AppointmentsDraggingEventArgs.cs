@@ -10,6 +10,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.Appointments = appointments;
 			this.Phase = phase;
 			this.HasCopies = hasCopies;
+			this.AllowOwnerChange = true;
 		}
 
 		public ReadOnlyAppointmentsCollection Appointments { get; private set; }
@@ -19,6 +20,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		public bool HasCopies { get; private set; }
 
 		public bool AllowCopy { get; set; }
+		/// <summary>Whether the appointments may be dragged to another owner (true by default).</summary>
 		public bool AllowOwnerChange { get; set; }
 	}
 }

@@ -15,7 +15,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		public Owner ActiveOwner
 		{
 			get { return this.activeOwner; }
-			set { this.activeOwner = value; this.Invalidate(); }
+			set { this.activeOwner = value; this.CalendarInfo.LastActiveOwner = value; this.Invalidate(); }
 		}
 
 		/// <summary>The owner whose part of the control is under the point (null in this base: the stand-in lays out no owners).</summary>

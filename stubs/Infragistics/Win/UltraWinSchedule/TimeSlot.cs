@@ -10,14 +10,14 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.ToFromMidnight = endTime;
 			System.DateTime date = startTime < System.TimeSpan.Zero ? System.DateTime.MinValue.AddDays(1) : System.DateTime.MinValue;
 			this.StartTime = date.Add(startTime);
-			this.EndTime = date.Add(endTime);
+			this.EndTime = date.Add(endTime).AddMinutes(-1);
 		}
 
 		/// <summary>Where the slot begins and ends, from its day's midnight (negative before it, past a day after the next midnight).</summary>
 		internal System.TimeSpan FromMidnight { get; private set; }
 		internal System.TimeSpan ToFromMidnight { get; private set; }
 
-		/// <summary>When the slot begins: its time of day (on the first possible date; a slot ending at or after midnight is on the next day).</summary>
+		/// <summary>When the slot begins and ends: its times of day (on the first possible date; a slot ending after midnight is on the next day); the end is a minute before the next slot begins.</summary>
 		public System.DateTime StartTime { get; private set; }
 		public System.DateTime EndTime { get; private set; }
 

@@ -195,15 +195,18 @@ namespace Infragistics.Win.UltraWinSchedule
 			base.OnKeyDown(e);
 		}
 
-		/// <summary>An empty control shows its NullDateLabel (nothing by default) where the date shows.</summary>
+		/// <summary>An empty control shows its NullDateLabel (nothing by default) where the date shows. Mono's picker fills its face in the
+		/// window colour whatever its BackColor: a back colour of its own (a validator's error look) is filled here, the date over it.</summary>
 		protected override void OnPaint(System.Windows.Forms.PaintEventArgs e)
 		{
 			base.OnPaint(e);
-			if (!this.isNull)
+			bool ownBack = this.BackColor != System.Drawing.SystemColors.Window;
+			if (!this.isNull && !ownBack)
 				return;
 			System.Drawing.Rectangle text = new System.Drawing.Rectangle(2, 2, Math.Max(0, this.ClientSize.Width - System.Windows.Forms.SystemInformation.VerticalScrollBarWidth - 6), Math.Max(0, this.ClientSize.Height - 4));
-			e.Graphics.FillRectangle(System.Drawing.SystemBrushes.Window, text);
-			System.Windows.Forms.TextRenderer.DrawText(e.Graphics, this.NullDateLabel ?? string.Empty, this.Font, text, System.Drawing.SystemColors.WindowText,
+			using (System.Drawing.SolidBrush back = new System.Drawing.SolidBrush(ownBack ? this.BackColor : System.Drawing.SystemColors.Window))
+				e.Graphics.FillRectangle(back, text);
+			System.Windows.Forms.TextRenderer.DrawText(e.Graphics, this.isNull ? this.NullDateLabel ?? string.Empty : this.Text, this.Font, text, ownBack ? this.ForeColor : System.Drawing.SystemColors.WindowText,
 				System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.SingleLine);
 		}
 

@@ -318,10 +318,15 @@ namespace Infragistics.Win.UltraWinSchedule
 			return shown;
 		}
 
-		/// <summary>Shows a new appointment for the times as DisplayAppointmentDialog(appointment) does (saving it adds it); it is an all-day event only where AllowAllDayEvents.</summary>
+		/// <summary>The owner last made active in a view of the calendar (by a click in its part of the view).</summary>
+		internal Owner LastActiveOwner { get; set; }
+
+		/// <summary>Shows a new appointment for the times and the owner last made active in a view, as DisplayAppointmentDialog(appointment) does (saving it adds it); it is an all-day event only where AllowAllDayEvents.</summary>
 		public void DisplayAppointmentDialog(System.DateTime startDateTime, System.DateTime endDateTime, bool allDayEvent)
 		{
 			Appointment appointment = new Appointment(startDateTime, endDateTime) { AllDayEvent = allDayEvent && this.AllowAllDayEvents };
+			if (this.LastActiveOwner != null)
+				appointment.Owner = this.LastActiveOwner;
 			this.DisplayAppointmentDialog(appointment);
 		}
 

@@ -28,7 +28,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		public Infragistics.Win.Appearance WorkingHourTimeSlotAppearance { get; } = new Infragistics.Win.Appearance();
 		public Infragistics.Win.Appearance NonWorkingHourTimeSlotAppearance { get; } = new Infragistics.Win.Appearance();
 		public Infragistics.Win.Appearance SelectedTimeSlotAppearance { get; } = new Infragistics.Win.Appearance();
-		public TimeSlot GetTimeSlotFromTime(System.DateTime time) { /* the slot holding the time of day */ foreach (TimeSlot slot in this.TimeSlots) if (time.TimeOfDay >= slot.StartTime - System.DateTime.MinValue && time.TimeOfDay < slot.EndTime - System.DateTime.MinValue) return slot; return null; }
+		public TimeSlot GetTimeSlotFromTime(System.DateTime time) { /* the slot holding the time of day */ foreach (TimeSlot slot in this.TimeSlots) if (time.TimeOfDay >= slot.StartTime - System.DateTime.MinValue && time.TimeOfDay < slot.EndTime.AddMinutes(1) - System.DateTime.MinValue) return slot; return null; }
 		private readonly InViewColumnsCollection inViewColumns = new InViewColumnsCollection();
 
 		private AllDayEventAreaScrolling allDayEventAreaScrolling;
@@ -383,7 +383,7 @@ namespace Infragistics.Win.UltraWinSchedule
 					System.DateTime day = this.VisibleDays[0].Date;
 					return new DateTimeRange(day, day);
 				}
-				return new DateTimeRange(this.selectionStart, this.selectionEnd);
+				return new DateTimeRange(this.selectionStart, this.selectionEnd.AddMinutes(-1));
 			}
 		}
 
@@ -637,11 +637,13 @@ namespace Infragistics.Win.UltraWinSchedule
 			return time;
 		}
 
-		/// <summary>The owner of the column under the point (null outside the slots).</summary>
+		/// <summary>The owner of the column under the point, in the all-day event area too (null outside the columns).</summary>
 		public override Owner OwnerFromPoint(System.Drawing.Point point)
 		{
 			System.DateTime? time;
 			Owner owner;
+			if (point.Y >= HeaderHeight && point.Y < this.SlotsTop)
+				point.Y = this.SlotsTop;
 			this.ColumnFromPoint(point, out time, out owner);
 			return owner;
 		}
@@ -811,8 +813,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			}
 			if (!this.AutoAppointmentCreate || this.SlotTimeFromPoint(e.Location) == null)
 				return;
-			DateTimeRange range = this.SelectedTimeSlotRange;
-			Appointment appointment = new Appointment(range.StartDateTime, range.EndDateTime);
+			Appointment appointment = new Appointment(this.selectionStart, this.selectionEnd);
 			Owner owner = this.OwnerFromPoint(e.Location);
 			if (owner != null && owner != this.CalendarInfo.Owners.UnassignedOwner)
 				appointment.Owner = owner;
@@ -865,6 +866,15 @@ namespace Infragistics.Win.UltraWinSchedule
 			return levels;
 		}
 
+		private readonly System.Collections.Generic.HashSet<AppearanceBase> followedAppearances = new System.Collections.Generic.HashSet<AppearanceBase>();
+
+		/// <summary>A change of the time range appearance (once drawn with) draws the view again.</summary>
+		private void Follow(AppearanceBase appearance)
+		{
+			if (appearance != null && this.followedAppearances.Add(appearance))
+				appearance.Changed += (sender, e) => this.Invalidate();
+		}
+
 		/// <summary>A slot's color: the back color of a time range appearance of the owner's settings covering it, else the owner's (else
 		/// the view's) working or non-working hour appearance, else the owner's color scheme's.</summary>
 		private System.Drawing.Color SlotBackColor(Owner owner, System.DateTime time)
@@ -872,8 +882,11 @@ namespace Infragistics.Win.UltraWinSchedule
 			System.Collections.Generic.List<TimeSlotSettings> levels = this.SettingsLevels(owner, time.Date);
 			foreach (TimeSlotSettings level in levels)
 				foreach (TimeRangeAppearance range in level.TimeRangeAppearances)
+				{
+					this.Follow(range.Appearance);
 					if (time.TimeOfDay >= range.TimeRange.StartTime && time.TimeOfDay < range.TimeRange.EndTime && range.Appearance != null && !range.Appearance.BackColor.IsEmpty)
 						return range.Appearance.BackColor;
+				}
 			bool working = this.IsWorkingTime(owner, levels, time);
 			System.Drawing.Color color = working
 				? (owner.HasWorkingHourTimeSlotAppearance ? owner.WorkingHourTimeSlotAppearance.BackColor : System.Drawing.Color.Empty)

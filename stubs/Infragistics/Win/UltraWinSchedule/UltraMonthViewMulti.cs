@@ -358,11 +358,16 @@ namespace Infragistics.Win.UltraWinSchedule
 				{
 					MonthViewMulti.DayUIElement day = element as MonthViewMulti.DayUIElement;
 					this.FillWith(g, text.Rect, element is MonthViewMulti.MonthUIElement ? calendarLook.MonthHeaderAppearance : element is MonthViewMulti.WeekUIElement ? calendarLook.WeekHeaderAppearance : null);
-					// A day takes the looks' day appearances, the general first (the trailing or today's, then a day with activity's and the active day's over them); the last fore colour set draws its number.
+					// A day takes the looks' day appearances, the general first (an alternate month's, the trailing or today's, then a day with activity's and the active day's over them); the last fore colour set draws its number.
 					System.Drawing.Color fore = System.Drawing.Color.Empty;
+					// The text's looks (a day's, else its header's) give its font, a later one's font data over an earlier one's.
+					System.Collections.Generic.List<AppearanceBase> dayAppearances = new System.Collections.Generic.List<AppearanceBase> { element is MonthViewMulti.MonthUIElement ? calendarLook.MonthHeaderAppearance : element is MonthViewMulti.WeekUIElement ? calendarLook.WeekHeaderAppearance : element is MonthViewMulti.DayOfWeekHeaderUIElement ? calendarLook.DayOfWeekHeaderAppearance : null };
 					if (day != null)
 					{
-						System.Collections.Generic.List<AppearanceBase> dayAppearances = new System.Collections.Generic.List<AppearanceBase>(calendarLook.DayAppearances(day.Date, day.Day.Week));
+						dayAppearances = new System.Collections.Generic.List<AppearanceBase>(calendarLook.DayAppearances(day.Date, day.Day.Week));
+						// A day of an alternate (even) month takes the alternate month's day appearance.
+						if (!day.IsTrailingDay && day.Date.Month % 2 == 0)
+							dayAppearances.Add(calendarLook.AlternateMonthDayAppearance);
 						dayAppearances.Add(day.IsTrailingDay ? calendarLook.TrailingDayAppearance : day.Date == System.DateTime.Today ? calendarLook.TodayAppearance : null);
 						if (!day.IsTrailingDay && this.CalendarInfo.HasActivity(day.Date))
 							dayAppearances.Add(calendarLook.DayWithActivityAppearance);
@@ -384,8 +389,20 @@ namespace Infragistics.Win.UltraWinSchedule
 						this.FillWith(g, day.Rect, calendarLook.SelectedDayAppearance);
 					}
 					bool grey = day != null && (day.IsTrailingDay || !day.Day.EnabledResolved);
-					System.Windows.Forms.TextRenderer.DrawText(g, text.Text, font, text.Rect, grey ? System.Drawing.SystemColors.GrayText : day != null && !day.IsTrailingDay && this.IsSelected(day.Day) ? System.Drawing.SystemColors.HighlightText : !look.ForeColor.IsEmpty ? look.ForeColor : !fore.IsEmpty ? fore : this.ForeColor,
-						System.Windows.Forms.TextFormatFlags.HorizontalCenter | System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.SingleLine);
+					System.Drawing.Font textFont = null;
+					foreach (AppearanceBase appearance in dayAppearances)
+					{
+						System.Drawing.Font next = appearance is Appearance ? AppearancePainting.CreateFont(textFont ?? font, ((Appearance)appearance).FontData) : null;
+						if (next != null)
+						{
+							if (textFont != null)
+								textFont.Dispose();
+							textFont = next;
+						}
+					}
+					using (textFont)
+						System.Windows.Forms.TextRenderer.DrawText(g, text.Text, textFont ?? font, text.Rect, grey ? System.Drawing.SystemColors.GrayText : day != null && !day.IsTrailingDay && this.IsSelected(day.Day) ? System.Drawing.SystemColors.HighlightText : !look.ForeColor.IsEmpty ? look.ForeColor : !fore.IsEmpty ? fore : this.ForeColor,
+							System.Windows.Forms.TextFormatFlags.HorizontalCenter | System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.SingleLine);
 				}
 				this.Paint(g, child, font);
 			}

@@ -50,10 +50,10 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		public MonthViewSingle.KeyActionMappings KeyActionMappings { get; } = new MonthViewSingle.KeyActionMappings();
 
-		/// <summary>Performs the action as a key would (the shift and control flags are kept by no action here).</summary>
+		/// <summary>Performs the action as a key would, with the shift and control keys held as the flags say.</summary>
 		public bool PerformAction(MonthViewSingle.UltraMonthViewSingleAction action, bool shift, bool control)
 		{
-			return this.PerformDayAction(action.ToString());
+			return this.PerformDayAction(action.ToString(), shift, control);
 		}
 	}
 }

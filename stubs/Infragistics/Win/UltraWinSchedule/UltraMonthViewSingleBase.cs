@@ -20,8 +20,9 @@ namespace Infragistics.Win.UltraWinSchedule
 			}
 		}
 
-		/// <summary>Performs an action of the views by name on the calendar's active day; false when the state does not permit it (a move needs an active day).</summary>
-		protected bool PerformDayAction(string action)
+		/// <summary>Performs an action of the views by name on the calendar's active day; false when the state does not permit it (a move needs an active day).
+		/// A move with shift selects from the other end of the active day's selected range (else the old day) to the new day; with control it adds the new day to the selection.</summary>
+		protected bool PerformDayAction(string action, bool shift, bool control)
 		{
 			if (action == "ActivateToday")
 			{
@@ -34,7 +35,19 @@ namespace Infragistics.Win.UltraWinSchedule
 			int days = action == "NextDay" ? 1 : action == "PreviousDay" ? -1 : action == "NextWeek" ? 7 : action == "PreviousWeek" ? -7 : 0;
 			if (days == 0)
 				return false;
-			this.CalendarInfo.ActivateDay(active.Date.AddDays(days));
+			System.DateTime to = active.Date.AddDays(days);
+			if (shift)
+			{
+				System.DateTime anchor = active.Date;
+				foreach (DateRange range in this.CalendarInfo.SelectedDateRanges)
+					if (range.StartDate <= active.Date && range.EndDate >= active.Date)
+						anchor = range.StartDate == active.Date ? range.EndDate : range.StartDate;
+				this.CalendarInfo.SelectedDateRanges.Clear();
+				this.CalendarInfo.SelectedDateRanges.Add(anchor, to);
+			}
+			else if (control)
+				this.CalendarInfo.SelectedDateRanges.Add(to);
+			this.CalendarInfo.ActivateDay(to);
 			this.Invalidate();
 			return true;
 		}
@@ -187,11 +200,20 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.panFromY = -1;
 		}
 
-		/// <summary>A double click on an appointment opens its dialog.</summary>
+		/// <summary>A double click on an appointment opens its dialog; on a day elsewhere, the dialog of a new all-day appointment of that day (and the owner there).</summary>
 		protected override void OnMouseDoubleClick(System.Windows.Forms.MouseEventArgs e)
 		{
 			base.OnMouseDoubleClick(e);
-			Appointment appointment = e.Button == System.Windows.Forms.MouseButtons.Left ? this.GetActivityFromPoint(e.X, e.Y) as Appointment : null;
+			object activity = e.Button == System.Windows.Forms.MouseButtons.Left ? this.GetActivityFromPoint(e.X, e.Y) : null;
+			Appointment appointment = activity as Appointment;
+			Day day = e.Button == System.Windows.Forms.MouseButtons.Left && activity == null ? this.GetDayFromPoint(e.X, e.Y) : null;
+			if (day != null)
+			{
+				appointment = new Appointment(day.Date, day.Date.AddDays(1)) { AllDayEvent = this.CalendarInfo.AllowAllDayEvents };
+				Owner owner = this.OwnerFromPoint(e.Location);
+				if (owner != null)
+					appointment.Owner = owner;
+			}
 			if (appointment == null)
 				return;
 			this.CalendarInfo.DisplayAppointmentDialog(appointment);
@@ -223,7 +245,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			foreach (KeyActionMappingBase mapping in mappings)
 				if (mapping.KeyCode == e.KeyCode && (state & mapping.StateRequired) == mapping.StateRequired && (state & mapping.StateDisallowed) == 0)
 				{
-					e.Handled = this.PerformDayAction(mapping.ActionCode.ToString());
+					e.Handled = this.PerformDayAction(mapping.ActionCode.ToString(), e.Shift, e.Control);
 					return;
 				}
 		}
@@ -454,6 +476,7 @@ namespace Infragistics.Win.UltraWinSchedule
 					DayLook dateLook = look.GetDayLook(date, true);
 					System.Collections.Generic.List<object> activities = this.GetActivities(date);
 					bool active = this.CalendarInfo.ActiveDay != null && this.CalendarInfo.ActiveDay.Date == date;
+					bool daySelected = active || System.Linq.Enumerable.Any(this.CalendarInfo.SelectedDateRanges, range => range.StartDate <= date && date <= range.EndDate);
 					System.Collections.Generic.List<AppearanceBase> dayAppearances = new System.Collections.Generic.List<AppearanceBase>(look.DayAppearances(date, week));
 					if (this is UltraMonthViewSingle && date.Month % 2 == 0)
 						dayAppearances.Add(look.AlternateMonthDayAppearance);
@@ -474,11 +497,11 @@ namespace Infragistics.Win.UltraWinSchedule
 					this.FillWith(g, number.Rect, look.DayHeaderAppearance);
 					this.FillWith(g, number.Rect, dateLook.HeaderAppearance);
 					this.FillLook(g, number.Rect, numberLook);
-					// The calendar's active day shows its date line highlighted.
-					if (active)
+					// The calendar's active and selected days show their date lines highlighted.
+					if (daySelected)
 						g.FillRectangle(System.Drawing.SystemBrushes.Highlight, bounds.X + 1, bounds.Y + 1, bounds.Width - 2, LineHeight - 1);
 					if (!numberDrawn)
-						System.Windows.Forms.TextRenderer.DrawText(g, date.ToString("d"), this.Font, new System.Drawing.Rectangle(bounds.X + 2, bounds.Y, bounds.Width - 4, LineHeight), active ? System.Drawing.SystemColors.HighlightText : !numberLook.ForeColor.IsEmpty ? numberLook.ForeColor : numberFore.IsEmpty ? this.ForeColor : numberFore, flags);
+						System.Windows.Forms.TextRenderer.DrawText(g, date.ToString("d"), this.Font, new System.Drawing.Rectangle(bounds.X + 2, bounds.Y, bounds.Width - 4, LineHeight), daySelected ? System.Drawing.SystemColors.HighlightText : !numberLook.ForeColor.IsEmpty ? numberLook.ForeColor : numberFore.IsEmpty ? this.ForeColor : numberFore, flags);
 					for (int i = 0; i < activities.Count; i++)
 					{
 						object activity = activities[i];

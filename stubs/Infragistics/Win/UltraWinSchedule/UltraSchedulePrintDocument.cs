@@ -92,8 +92,10 @@ namespace Infragistics.Win.UltraWinSchedule
 			if (this.CalendarInfo != null)
 			{
 				List<Appointment> appointments = new List<Appointment>();
+				// Hidden owners' appointments aren't printed, nor with ExcludeNonWorkingDays those on days that aren't the calendar's work days.
 				foreach (Appointment appointment in this.CalendarInfo.Appointments)
-					if (this.PrintRange != SchedulePrintRange.Specified || (appointment.StartDateTime.Date >= this.StartDate.Date && appointment.StartDateTime.Date <= this.EndDate.Date))
+					if ((this.PrintRange != SchedulePrintRange.Specified || (appointment.StartDateTime.Date >= this.StartDate.Date && appointment.StartDateTime.Date <= this.EndDate.Date))
+						&& (appointment.Owner == null || appointment.Owner.Visible) && (!this.ExcludeNonWorkingDays || this.CalendarInfo.DaysOfWeek[appointment.StartDateTime.DayOfWeek].IsWorkDay))
 						appointments.Add(appointment);
 				appointments.Sort((a, b) => a.StartDateTime.CompareTo(b.StartDateTime));
 				string period = null;

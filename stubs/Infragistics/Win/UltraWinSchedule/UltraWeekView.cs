@@ -10,10 +10,10 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		public WeekView.KeyActionMappings KeyActionMappings { get; } = new WeekView.KeyActionMappings();
 
-		/// <summary>Performs the action as a key would (the shift and control flags are kept by no action here).</summary>
+		/// <summary>Performs the action as a key would, with the shift and control keys held as the flags say.</summary>
 		public bool PerformAction(WeekView.UltraWeekViewAction action, bool shift, bool control)
 		{
-			return this.PerformDayAction(action.ToString());
+			return this.PerformDayAction(action.ToString(), shift, control);
 		}
 	}
 }

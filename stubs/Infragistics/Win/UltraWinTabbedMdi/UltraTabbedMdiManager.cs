@@ -873,7 +873,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 					Rectangle content = new Rectangle(bounds.X, strip.AtBottom ? bounds.Y : bounds.Y + height, bounds.Width, bounds.Height - height);
 					stripBounds.Offset(origin);
 					strip.Bounds = stripBounds;
-					strip.BringToFront();
+					this.RaiseOverClient(strip);
 					strip.Invalidate();
 					foreach (MdiTab tab in group.Tabs)
 					{
@@ -905,7 +905,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 						splitterBounds.Offset(origin);
 						splitter.Bounds = splitterBounds;
 						splitter.Visible = splitterWidth > 0;
-						splitter.BringToFront();
+						this.RaiseOverClient(splitter);
 					}
 					position += group.Extent + splitterWidth;
 				}
@@ -914,6 +914,14 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			{
 				this.layingOut = false;
 			}
+		}
+
+		/// <summary>Puts the strip or splitter in front of the MDI client it lies over, but not in front of what the parent shows over the client (a flown-out dock pane).</summary>
+		private void RaiseOverClient(Control control)
+		{
+			int client = this.mdiParent.Controls.GetChildIndex(this.mdiClient);
+			if (this.mdiParent.Controls.GetChildIndex(control) > client)
+				this.mdiParent.Controls.SetChildIndex(control, client);
 		}
 
 		/// <summary>Gives the groups extents that fill the length: equal shares while a group has none yet, else their extents scaled.</summary>

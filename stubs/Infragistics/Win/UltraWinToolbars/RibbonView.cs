@@ -192,6 +192,18 @@ namespace Infragistics.Win.UltraWinToolbars
 				keyboardActive.SetValue(dropDown, false, null);
 		}
 
+		/// <summary>Lets go the keyboard capture of the view's strips: Mono makes a strip the capture when focus moves onto it (the dialog
+		/// closing by its cancel button), and the next key would then reach the disposed strip.</summary>
+		private static void ReleaseCaptures(Control parent)
+		{
+			foreach (Control child in parent.Controls)
+			{
+				if (child is ToolStrip)
+					ReleaseCapture((ToolStrip)child);
+				ReleaseCaptures(child);
+			}
+		}
+
 		/// <summary>A collapsed group's drop-down (goes with the ribbon).</summary>
 		private ToolStripDropDown groupDropDown;
 
@@ -211,6 +223,8 @@ namespace Infragistics.Win.UltraWinToolbars
 					ReleaseCapture(dropDown);
 					dropDown.Dispose();
 				}
+			if (disposing)
+				ReleaseCaptures(this);
 			Application.Idle -= this.OnIdle;
 			Application.RemoveMessageFilter(this);
 			base.Dispose(disposing);

@@ -1001,6 +1001,9 @@ namespace Infragistics.Win.UltraWinTree
 				foreach (UltraTreeNodeColumn column in cellSet.Columns)
 					if (column.Visible && !IsChapteredColumn(column))
 						cellHeight = Math.Max(cellHeight, column.LayoutInfo.PreferredCellSize.Height);
+			// Captions above the cells (free-form LabelPosition Top) take a line of their own.
+			if (cellSet != null && !this.IsColumnView && cellSet.LabelPosition == NodeLayoutLabelPosition.Top)
+				cellHeight = Math.Max(cellHeight, this.NodeHeight) + this.Font.Height;
 			if (cellHeight > this.NodeHeight)
 				return cellHeight;
 			if (this.ResolveSetting(node, o => o.Multiline, DefaultableBoolean.Default) == DefaultableBoolean.True)
@@ -1068,7 +1071,7 @@ namespace Infragistics.Win.UltraWinTree
 		}
 
 		// Cells: in the free-form and Outlook Express views a node with cell values shows the visible columns of its
-		// column set as cells side by side, each (free-form, unless the set's LabelPosition is None) after its
+		// column set as cells side by side, each (free-form, unless the set's LabelPosition is None) after (Top: below) its
 		// column's caption. A column is as wide as its PreferredCellSize, else as its widest text among the shown
 		// nodes; AutoFitColumns ResizeAllColumns (Outlook Express view) stretches the cells to the tree's width.
 		private const int CellGap = 3;
@@ -1120,6 +1123,7 @@ namespace Infragistics.Win.UltraWinTree
 			public UltraTreeNodeColumn Column;
 			public string Caption;
 			public int LabelWidth, CellWidth;
+			public bool CaptionAbove;
 		}
 
 		/// <summary>The node's shown cells left to right: each column's caption (where labels show) and cell widths.</summary>
@@ -1140,6 +1144,13 @@ namespace Infragistics.Win.UltraWinTree
 				}
 				string caption = labels ? (column.Text ?? column.Key) + ":" : null;
 				CellPlace place = new CellPlace { Column = column, Caption = caption, LabelWidth = caption != null ? TextRenderer.MeasureText(caption, this.Font, Size.Empty, TextFormatFlags.NoPrefix).Width + 2 : 0, CellWidth = width };
+				// LabelPosition Top: the caption above the cell, the cell as wide as the wider of the two.
+				if (caption != null && columnSet.LabelPosition == NodeLayoutLabelPosition.Top)
+				{
+					place.CellWidth = Math.Max(place.CellWidth, place.LabelWidth);
+					place.LabelWidth = 0;
+					place.CaptionAbove = true;
+				}
 				places.Add(place);
 				total += place.LabelWidth + place.CellWidth + CellGap;
 			}
@@ -1158,25 +1169,29 @@ namespace Infragistics.Win.UltraWinTree
 		/// <summary>The element of one cell in a node's label (its context the cell): the column's caption, then the cell.</summary>
 		private sealed class NodeCellUIElement : UIElement
 		{
-			public NodeCellUIElement(UIElement parent, UltraTreeNodeCell cell, string caption, int labelWidth) : base(parent)
+			public NodeCellUIElement(UIElement parent, UltraTreeNodeCell cell, string caption, int labelWidth, int captionHeight) : base(parent)
 			{
 				this.PrimaryContext = cell;
 				this.Caption = caption;
 				this.LabelWidth = labelWidth;
+				this.CaptionHeight = captionHeight;
 			}
 
 			public readonly string Caption;
 			public readonly int LabelWidth;
+
+			/// <summary>The height of the caption's line above the cell (LabelPosition Top), else 0.</summary>
+			public readonly int CaptionHeight;
 
 			public UltraTreeNodeCell Cell
 			{
 				get { return (UltraTreeNodeCell)this.PrimaryContext; }
 			}
 
-			/// <summary>The cell's own area, right of its caption.</summary>
+			/// <summary>The cell's own area, right of its caption (or below it).</summary>
 			public Rectangle CellRect
 			{
-				get { return new Rectangle(this.Rect.X + this.LabelWidth, this.Rect.Y, Math.Max(0, this.Rect.Width - this.LabelWidth), this.Rect.Height); }
+				get { return new Rectangle(this.Rect.X + this.LabelWidth, this.Rect.Y + this.CaptionHeight, Math.Max(0, this.Rect.Width - this.LabelWidth), Math.Max(0, this.Rect.Height - this.CaptionHeight)); }
 			}
 		}
 
@@ -1412,7 +1427,7 @@ namespace Infragistics.Win.UltraWinTree
 				if (columnSet != null)
 					foreach (CellPlace place in this.GetCellPlaces(node, columnSet, this.NodeAreaWidth - rect.X))
 					{
-						element.ChildElements.Add(new NodeCellUIElement(element, node.Cells[place.Column], place.Caption, place.LabelWidth) { Rect = new Rectangle(x, rect.Y, place.LabelWidth + place.CellWidth, rect.Height) });
+						element.ChildElements.Add(new NodeCellUIElement(element, node.Cells[place.Column], place.Caption, place.LabelWidth, place.CaptionAbove ? this.Font.Height : 0) { Rect = new Rectangle(x, rect.Y, place.LabelWidth + place.CellWidth, rect.Height) });
 						x += place.LabelWidth + place.CellWidth + CellGap;
 					}
 			}
@@ -1460,11 +1475,22 @@ namespace Infragistics.Win.UltraWinTree
 			}
 			int maxWidth = this.ResolveSetting(node, o => o.MaxLabelWidth, 0);
 			bool multiline = this.ResolveSetting(node, o => o.Multiline, DefaultableBoolean.Default) == DefaultableBoolean.True;
-			Size textSize = TextRenderer.MeasureText(multiline ? this.GetLabelText(node) : OneLine(this.GetLabelText(node)), this.Font, new Size(multiline && maxWidth > 0 ? maxWidth : int.MaxValue, 0), (multiline ? TextFormatFlags.WordBreak : TextFormatFlags.SingleLine) | TextFormatFlags.NoPrefix);
+			Size textSize;
+			using (Font font = this.CreateNodeFont(node))
+				textSize = TextRenderer.MeasureText(multiline ? this.GetLabelText(node) : OneLine(this.GetLabelText(node)), font ?? this.Font, new Size(multiline && maxWidth > 0 ? maxWidth : int.MaxValue, 0), (multiline ? TextFormatFlags.WordBreak : TextFormatFlags.SingleLine) | TextFormatFlags.NoPrefix);
 			int width = textSize.Width + 4 + (this.ShowsEditorButton(node) ? 16 : 0);
 			if (maxWidth > 0)
 				width = Math.Min(width, maxWidth);
 			return new Rectangle(textX, top, Math.Max(0, width), height);
+		}
+
+		/// <summary>The node's label font: the tree's font with the font data of the node's resolved appearance, null where that changes nothing.</summary>
+		private Font CreateNodeFont(UltraTreeNode node)
+		{
+			AppearanceData appearance = new AppearanceData();
+			AppearancePropFlags requested = AppearancePropFlags.FontData;
+			this.ResolveNodeAppearance(node, ref appearance, ref requested);
+			return AppearancePainting.CreateFont(this.Font, appearance.FontData);
 		}
 
 		private const int NodeImageWidth = 18;
@@ -1556,7 +1582,7 @@ namespace Infragistics.Win.UltraWinTree
 			return this.ResolveSetting(node, o => o.LabelEdit, DefaultableBoolean.Default) == DefaultableBoolean.True;
 		}
 
-		// Label editing: a text box (a drop-down list for a value-list editor, a date editor or masked edit control for a date or masked editor) over the label.
+		// Label editing: a text box (a drop-down list for a value-list editor, a list of colours for a colour editor, a date editor or masked edit control for a date or masked editor) over the label.
 		private Control labelEditor;
 		private UltraTreeNode editNode;
 		private ValueList editList;
@@ -1583,6 +1609,17 @@ namespace Infragistics.Win.UltraWinTree
 				ComboBox combo = new ComboBox { DropDownStyle = ComboBoxStyle.DropDownList };
 				foreach (ValueListItem item in this.editList.ValueListItems)
 					combo.Items.Add(item.DisplayText);
+				combo.SelectedItem = this.GetDisplayText(node);
+				this.labelEditor = combo;
+			}
+			else if (editor is ColorPickerEditor)
+			{
+				// A colour editor drops down the named colours, each with its swatch; the node takes the picked colour's name.
+				ComboBox combo = new ComboBox { DropDownStyle = ComboBoxStyle.DropDownList, DrawMode = DrawMode.OwnerDrawFixed };
+				foreach (KnownColor known in Enum.GetValues(typeof(KnownColor)))
+					if (!Color.FromKnownColor(known).IsSystemColor)
+						combo.Items.Add(known.ToString());
+				combo.DrawItem += OnColorItemDraw;
 				combo.SelectedItem = this.GetDisplayText(node);
 				this.labelEditor = combo;
 			}
@@ -1616,7 +1653,23 @@ namespace Infragistics.Win.UltraWinTree
 			this.editNode = node;
 			this.Controls.Add(this.labelEditor);
 			this.labelEditor.Focus();
+			if (editor is ColorPickerEditor)
+				((ComboBox)this.labelEditor).DroppedDown = true;
 			return true;
+		}
+
+		/// <summary>Draws a colour of the colour editor's list: its swatch and its name.</summary>
+		private static void OnColorItemDraw(object sender, DrawItemEventArgs e)
+		{
+			e.DrawBackground();
+			if (e.Index < 0)
+				return;
+			string name = (string)((ComboBox)sender).Items[e.Index];
+			Rectangle swatch = new Rectangle(e.Bounds.X + 2, e.Bounds.Y + 2, 20, Math.Max(0, e.Bounds.Height - 4));
+			using (SolidBrush brush = new SolidBrush(Color.FromName(name)))
+				e.Graphics.FillRectangle(brush, swatch);
+			e.Graphics.DrawRectangle(SystemPens.ControlDark, swatch);
+			TextRenderer.DrawText(e.Graphics, name, e.Font, new Rectangle(swatch.Right + 4, e.Bounds.Y, Math.Max(0, e.Bounds.Right - swatch.Right - 4), e.Bounds.Height), e.ForeColor, TextFormatFlags.VerticalCenter | TextFormatFlags.Left);
 		}
 
 		/// <summary>Ends the label edit; unless cancelled the node takes the edited text (a list item's value as text) and AfterLabelEdit is raised.</summary>
@@ -1637,7 +1690,7 @@ namespace Infragistics.Win.UltraWinTree
 				{
 					if (combo.SelectedIndex >= 0)
 					{
-						object value = this.editList.ValueListItems[combo.SelectedIndex].DataValue;
+						object value = this.editList != null ? this.editList.ValueListItems[combo.SelectedIndex].DataValue : combo.SelectedItem;
 						node.Text = value != null ? value.ToString() : null;
 					}
 				}
@@ -1921,8 +1974,9 @@ namespace Infragistics.Win.UltraWinTree
 			if (this.FilterDraws(DrawPhase.BeforeDrawForeground, element, appearance) || element.ChildElements.Count > 0)
 				return;
 			bool multiline = this.ResolveSetting(node, o => o.Multiline, DefaultableBoolean.Default) == DefaultableBoolean.True;
-			TextRenderer.DrawText(graphics, multiline ? element.Text : OneLine(element.Text), this.Font, textBounds, appearance.ForeColor.IsEmpty ? this.ForeColor : appearance.ForeColor,
-				TextFormatFlags.Left | TextFormatFlags.NoPrefix | TextFormatFlags.EndEllipsis | (multiline ? TextFormatFlags.WordBreak | TextFormatFlags.Top : TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine));
+			using (Font font = AppearancePainting.CreateFont(this.Font, appearance.FontData))
+				TextRenderer.DrawText(graphics, multiline ? element.Text : OneLine(element.Text), font ?? this.Font, textBounds, appearance.ForeColor.IsEmpty ? this.ForeColor : appearance.ForeColor,
+					TextFormatFlags.Left | TextFormatFlags.NoPrefix | TextFormatFlags.EndEllipsis | (multiline ? TextFormatFlags.WordBreak | TextFormatFlags.Top : TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine));
 		}
 
 		/// <summary>A label's or cell's border in the style (none for Default and None; Dotted dotted, else solid), in the colour given, else ControlDark.</summary>
@@ -1938,7 +1992,7 @@ namespace Infragistics.Win.UltraWinTree
 			}
 		}
 
-		/// <summary>A cell: its caption (where labels show) in the node's colour, then its value on the cell's resolved appearance, with the border its BorderStyleCell asks for (Default: solid in the Grid view, else none); the active cell has a focus rectangle while the tree has the focus.</summary>
+		/// <summary>A cell: its caption (where labels show, left of it or above it) in the node's colour, then its value on the cell's resolved appearance, with the border its BorderStyleCell asks for (Default: solid in the Grid view, else none); the active cell has a focus rectangle while the tree has the focus.</summary>
 		private void PaintCell(Graphics graphics, NodeCellUIElement element)
 		{
 			UltraTreeNodeCell cell = element.Cell;
@@ -1947,8 +2001,8 @@ namespace Infragistics.Win.UltraWinTree
 			this.ResolveNodeAppearance(cell.Node, ref nodeAppearance, ref nodeRequested);
 			Color nodeForeColor = nodeAppearance.ForeColor.IsEmpty ? this.ForeColor : nodeAppearance.ForeColor;
 			TextFormatFlags flags = TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.NoPrefix;
-			if (element.LabelWidth > 0)
-				TextRenderer.DrawText(graphics, element.Caption, this.Font, new Rectangle(element.Rect.X, element.Rect.Y, element.LabelWidth, element.Rect.Height), nodeForeColor, flags);
+			if (element.LabelWidth > 0 || element.CaptionHeight > 0)
+				TextRenderer.DrawText(graphics, element.Caption, this.Font, new Rectangle(element.Rect.X, element.Rect.Y, element.CaptionHeight > 0 ? element.Rect.Width : element.LabelWidth, element.CaptionHeight > 0 ? element.CaptionHeight : element.Rect.Height), nodeForeColor, flags);
 			Rectangle rect = element.CellRect;
 			if (rect.Width <= 0 || rect.Height <= 0)
 				return;

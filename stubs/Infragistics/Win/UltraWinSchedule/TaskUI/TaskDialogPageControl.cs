@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): base of the task dialog's pages: the dialog, its task and project, the task's settings; ShowError keeps the message (no message box).
+// Stand-in for the vendor control library (not its code): base of the task dialog's pages: the dialog, its task and project, the task's settings; ShowError shows the message in a box.
 using System;
 using System.Windows.Forms;
 
@@ -36,9 +36,11 @@ namespace Infragistics.Win.UltraWinSchedule.TaskUI
 			return true;
 		}
 
+		/// <summary>Shows the message in a box titled as the dialog (and keeps it as the last message).</summary>
 		internal void ShowError(string message)
 		{
 			this.LastErrorMessage = message;
+			MessageBox.Show(this, message, this.TaskDialog == null ? string.Empty : this.TaskDialog.Text, MessageBoxButtons.OK, MessageBoxIcon.Error);
 		}
 	}
 }
