@@ -154,7 +154,6 @@ namespace Infragistics.Win.UltraWinGrid
 		public UltraGrid Grid { get { return this.grid as UltraGrid; } set { this.grid = value; } }
 		/// <summary>The grid or drop-down the layout belongs to.</summary>
 		internal UltraGridBase grid;
-		/// <summary>A plain stand-in: columns keep their widths.</summary>
 		/// <summary>Auto-resizes the columns of each band (see UltraGridBand.PerformAutoResizeColumns).</summary>
 		public void PerformAutoResizeColumns(bool sizeHiddenColumns, PerformAutoSizeType autoSizeType, AutoResizeColumnWidthOptions columnAutoSizeOptions)
 		{

@@ -258,7 +258,6 @@ namespace Infragistics.Win.UltraWinGrid
 			return this.cells[column].Text;
 		}
 
-		/// <summary>Deletes the row's item from the bound list.</summary>
 		/// <summary>Deletes the row's item from its list (a template add row has none: it isn't deleted).</summary>
 		public bool Delete(bool displayPrompt)
 		{
