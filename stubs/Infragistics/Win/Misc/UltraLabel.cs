@@ -175,8 +175,6 @@ namespace Infragistics.Win.Misc
                     e.Graphics.FillRectangle(brush, r);
         }
 
-        /// <summary>Without filters, a plain label (in the appearance's fore colour and bold font, its image left of the text, where set);
-        /// with one, the background and then each element: a text (unless the draw filter draws it) or a button.</summary>
         /// <summary>A new reading order draws the label anew (its image and text mirrored).</summary>
         protected override void OnRightToLeftChanged(System.EventArgs e)
         {
@@ -184,6 +182,8 @@ namespace Infragistics.Win.Misc
             this.Invalidate();
         }
 
+        /// <summary>Without filters, a plain label (in the appearance's fore colour and bold font, its image left of the text, where set);
+        /// with one, the background and then each element: a text (unless the draw filter draws it) or a button.</summary>
         protected override void OnPaint(PaintEventArgs e)
         {
             Image image = this.Appearance.Image as Image;

@@ -15,13 +15,14 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			UltraGridRow row = cell.Row;
 			UltraGridOverride own = row.Band.Override, layout = this.displayLayout.Override;
+			bool cellSelected = this.selected.Cells.Contains(cell), rowSelected = rowHighlighted && this.selected.Rows.Contains(row);
 			Appearance[] appearances =
 			{
-				this.selected.Cells.Contains(cell) ? own.SelectedCellAppearance : null,
-				this.selected.Cells.Contains(cell) ? layout.SelectedCellAppearance : null,
+				cellSelected ? own.SelectedCellAppearance : null,
+				cellSelected ? layout.SelectedCellAppearance : null,
 				rowHighlighted && row == this.ActiveRow && layout.ActiveAppearancesEnabled != DefaultableBoolean.False ? layout.ActiveRowAppearance : null,
-				rowHighlighted && this.selected.Rows.Contains(row) ? own.SelectedRowAppearance : null,
-				rowHighlighted && this.selected.Rows.Contains(row) ? layout.SelectedRowAppearance : null,
+				rowSelected ? own.SelectedRowAppearance : null,
+				rowSelected ? layout.SelectedRowAppearance : null,
 			};
 			Color color = appearances.Where(a => a != null).Select(a => back ? a.BackColor : a.ForeColor).FirstOrDefault(c => !c.IsEmpty);
 			return !color.IsEmpty ? color : back ? SystemColors.Highlight : SystemColors.HighlightText;

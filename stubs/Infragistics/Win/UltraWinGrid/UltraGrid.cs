@@ -495,7 +495,11 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			foreach (PropertyDescriptor property in this.GetListItemFields(listAccessors))
 			{
-				if (typeof(IList).IsAssignableFrom(property.PropertyType) && !property.PropertyType.IsArray)
+				// The designer's column for the field takes it (for a child list, as its chaptered column).
+				bool designerColumn = band.Columns.Exists(property.Name) && band.Columns[property.Name].IsDesignerColumn;
+				if (designerColumn)
+					band.Columns[property.Name].Property = property;
+				if (UltraGridColumn.HoldsChildList(property))
 				{
 					UltraGridBand childBand = new UltraGridBand();
 					childBand.Key = property.Name;
@@ -510,13 +514,8 @@ namespace Infragistics.Win.UltraWinGrid
 						listAccessors.CopyTo(childAccessors, 0);
 					childAccessors[childAccessors.Length - 1] = property;
 					this.AddColumns(childBand, childAccessors);
-					// The designer's column for the child list is its chaptered column.
-					if (band.Columns.Exists(property.Name) && band.Columns[property.Name].IsDesignerColumn)
-						band.Columns[property.Name].Property = property;
 				}
-				else if (band.Columns.Exists(property.Name) && band.Columns[property.Name].IsDesignerColumn)
-					band.Columns[property.Name].Property = property;
-				else
+				else if (!designerColumn)
 					band.Columns.Add(new UltraGridColumn(band, property.Name, property));
 			}
 		}

@@ -262,7 +262,13 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Whether the column's field holds a child list (shown as a band of its own, not as a column).</summary>
 		public bool IsChaptered
 		{
-			get { return this.Property != null && typeof(System.Collections.IList).IsAssignableFrom(this.Property.PropertyType) && !this.Property.PropertyType.IsArray; }
+			get { return this.Property != null && HoldsChildList(this.Property); }
+		}
+
+		/// <summary>Whether the field holds a child list (a list that isn't an array).</summary>
+		internal static bool HoldsChildList(PropertyDescriptor property)
+		{
+			return typeof(System.Collections.IList).IsAssignableFrom(property.PropertyType) && !property.PropertyType.IsArray;
 		}
 
 		public RowLayoutColumnInfo RowLayoutColumnInfo { get { return this.rowLayoutColumnInfo ?? (this.rowLayoutColumnInfo = new RowLayoutColumnInfo()); } }

@@ -357,11 +357,12 @@ namespace Infragistics.Win.UltraWinSchedule
 				if (text != null)
 				{
 					MonthViewMulti.DayUIElement day = element as MonthViewMulti.DayUIElement;
-					this.FillWith(g, text.Rect, element is MonthViewMulti.MonthUIElement ? calendarLook.MonthHeaderAppearance : element is MonthViewMulti.WeekUIElement ? calendarLook.WeekHeaderAppearance : null);
+					Appearance header = element is MonthViewMulti.MonthUIElement ? calendarLook.MonthHeaderAppearance : element is MonthViewMulti.WeekUIElement ? calendarLook.WeekHeaderAppearance : null;
+					this.FillWith(g, text.Rect, header);
 					// A day takes the looks' day appearances, the general first (an alternate month's, the trailing or today's, then a day with activity's and the active day's over them); the last fore colour set draws its number.
 					System.Drawing.Color fore = System.Drawing.Color.Empty;
 					// The text's looks (a day's, else its header's) give its font, a later one's font data over an earlier one's.
-					System.Collections.Generic.List<AppearanceBase> dayAppearances = new System.Collections.Generic.List<AppearanceBase> { element is MonthViewMulti.MonthUIElement ? calendarLook.MonthHeaderAppearance : element is MonthViewMulti.WeekUIElement ? calendarLook.WeekHeaderAppearance : element is MonthViewMulti.DayOfWeekHeaderUIElement ? calendarLook.DayOfWeekHeaderAppearance : null };
+					System.Collections.Generic.List<AppearanceBase> dayAppearances = new System.Collections.Generic.List<AppearanceBase> { header ?? (element is MonthViewMulti.DayOfWeekHeaderUIElement ? calendarLook.DayOfWeekHeaderAppearance : null) };
 					if (day != null)
 					{
 						dayAppearances = new System.Collections.Generic.List<AppearanceBase>(calendarLook.DayAppearances(day.Date, day.Day.Week));
