@@ -159,6 +159,7 @@ namespace CardView.Tests
         [Fact]
         public void DraggingALabelsRightEdge_SizesTheLabelsOfEveryCard()
         {
+            this.Find<UltraComboEditor>("cmbCardSettings").SelectedIndex = 2;
             Rectangle value = this.Grid.Rows[0].Cells["CategoryName"].GetUIElement(null, null).Rect;
             foreach (string handler in new[] { "OnMouseDown", "OnMouseMove", "OnMouseUp" })
                 typeof(Control).GetMethod(handler, BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.Grid, new object[] { new MouseEventArgs(MouseButtons.Left, 1, handler == "OnMouseDown" ? value.X : value.X + 30, value.Y + 5, 0) });

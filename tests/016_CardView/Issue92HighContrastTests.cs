@@ -21,8 +21,9 @@ namespace CardView.Tests
                 UltraComboEditor styles = (UltraComboEditor)form.Controls.Find("cmbCardStyle", true).Single();
                 styles.SelectedIndex = styles.Items.Cast<object>().ToList().FindIndex(i => i.ToString() == "High Contrast");
                 UltraGrid grid = (UltraGrid)form.Controls.Find("ultraGrid1", true).Single();
-                Rectangle value = grid.Rows[1].Cells["CategoryName"].GetUIElement(null, null).Rect;
-                Rectangle label = new Rectangle(value.X - 60, value.Y, 60, value.Height);
+                Rectangle value = grid.Rows[0].Cells["CategoryName"].GetUIElement(null, null).Rect;
+                // The MergedLabels style shows the labels once, left of the first card (6 pixels of card spacing apart).
+                Rectangle label = new Rectangle(value.X - 7 - 60, value.Y, 60, value.Height);
                 using (Bitmap drawn = new Bitmap(grid.Width, grid.Height))
                 {
                     grid.DrawToBitmap(drawn, new Rectangle(Point.Empty, grid.Size));

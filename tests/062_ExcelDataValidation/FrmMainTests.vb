@@ -9,16 +9,16 @@ Imports Xunit
 
 Public Class FrmMainTests
 
-    Private Shared Function Find(Of T As Control)(form As Form, name As String) As T
+    Friend Shared Function Find(Of T As Control)(form As Form, name As String) As T
         Return DirectCast(form.Controls.Find(name, True).Single(), T)
     End Function
 
-    Private Shared Function Combo(form As Form, name As String) As UltraComboEditor
+    Friend Shared Function Combo(form As Form, name As String) As UltraComboEditor
         Return Find(Of UltraComboEditor)(form, name)
     End Function
 
     ' Presses Create in a fresh folder, closing any message box it shows; returns the captions shown.
-    Private Shared Function Create(form As frmMain, folder As String) As List(Of String)
+    Friend Shared Function Create(form As frmMain, folder As String) As List(Of String)
         Dim captions As New List(Of String)()
         Dim closer As New Timer() With {.Interval = 100}
         AddHandler closer.Tick, Sub(s, e)
@@ -39,7 +39,7 @@ Public Class FrmMainTests
         Return captions
     End Function
 
-    Private Shared Function NewFolder() As String
+    Friend Shared Function NewFolder() As String
         Dim folder = Path.Combine(Path.GetTempPath(), "062-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         Return folder

@@ -95,7 +95,8 @@ Public Class Form1Tests
                                  End Sub
                 AddHandler Application.Idle, closeWhenShown
                 Try
-                    GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(bar, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 20, 10, 0)})
+                    ' The first item, below the first group's header.
+                    GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(bar, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 20, 45, 0)})
                 Finally
                     RemoveHandler Application.Idle, closeWhenShown
                 End Try

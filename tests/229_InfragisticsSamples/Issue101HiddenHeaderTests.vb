@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Infragistics.Samples
 Imports Infragistics.Win.UltraWinExplorerBar
 Imports Xunit
@@ -6,15 +5,13 @@ Imports Xunit
 Public Class Issue101HiddenHeaderTests
 
     <Fact>
-    Public Sub SummaryHeader_IsHidden_SoTheLastHeaderIsMarch()
+    Public Sub SummaryHeader_IsHidden_SoItsLabelFollowsMarchsGraph()
         Dim form As New SampleForm()
         Try
             form.Show()
             Application.DoEvents()
             Dim bar = DirectCast(form.Controls.Find("ultraExplorerBar1", True).Single(), UltraExplorerBar)
-            ' A click on the bar's bottom line, where the last header shows.
-            GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, {New MouseEventArgs(MouseButtons.Left, 1, 10, bar.ClientSize.Height - 3, 0)})
-            Assert.Equal("March", bar.SelectedGroup.Key)
+            Assert.Equal(bar.Groups("March").Container.Bottom + bar.GroupSpacing, bar.Groups("Summary").Container.Top)
         Finally
             form.Close()
         End Try

@@ -17,10 +17,10 @@ Public Class FrmMortgageCalculatorTests
             form.Show()
             Dim band = form.grdCalcPayment.DisplayLayout.Bands(0)
             Assert.True(band.CardView)
-            ' One card as wide as the grid (AutoFit) and without a caption: its first line is the principal.
+            ' One card filling the grid right of the merged labels (AutoFit) and without a caption: its first line is the principal.
             Dim card = form.grdCalcPayment.Rows(0).GetUIElement().Rect
             Assert.Equal(card.Y + 1, form.grdCalcPayment.Rows(0).Cells("Principal").GetUIElement(Nothing, Nothing).Rect.Y)
-            Assert.True(card.Width > form.grdCalcPayment.ClientSize.Width - 20)
+            Assert.True(card.Right > form.grdCalcPayment.ClientSize.Width - 20)
             Assert.True(band.Columns("MonthlyInterest").Hidden)
             Assert.Equal("Term (years):", band.Columns("Term").Header.Caption)
             Assert.Equal("c", band.Columns("Payment").Format)

@@ -114,14 +114,15 @@ Public Class Issue88GridSamplesTests
             Dim grid As UltraGrid = form.UltraGrid1
             Dim last As Rectangle = grid.Rows(grid.Rows.Count - 1).GetUIElement().Rect
             Dim cell As Rectangle = grid.Rows(0).Cells(1).GetUIElement(Nothing, Nothing).Rect
-            Dim probe As New Point(cell.X + cell.Width \ 2, last.Bottom + 2 * last.Height + last.Height \ 2)
+            ' An empty row's cell border; the layout's white shows there without empty rows.
+            Dim probe As New Point(cell.X, last.Bottom + 2 * last.Height + last.Height \ 2)
             Assert.True(form.ultraCheckEditorShowEmptyRows.Checked)
             Using bitmap As Bitmap = Draw(grid)
-                Assert.Equal(SystemColors.Window.ToArgb(), bitmap.GetPixel(probe.X, probe.Y).ToArgb())
+                Assert.Equal(SystemColors.ControlLight.ToArgb(), bitmap.GetPixel(probe.X, probe.Y).ToArgb())
             End Using
             form.ultraCheckEditorShowEmptyRows.Checked = False
             Using bitmap As Bitmap = Draw(grid)
-                Assert.NotEqual(SystemColors.Window.ToArgb(), bitmap.GetPixel(probe.X, probe.Y).ToArgb())
+                Assert.Equal(SystemColors.Window.ToArgb(), bitmap.GetPixel(probe.X, probe.Y).ToArgb())
             End Using
         Finally
             explorer.Dispose()

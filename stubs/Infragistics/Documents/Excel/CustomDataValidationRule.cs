@@ -6,9 +6,10 @@ namespace Infragistics.Documents.Excel
 		/// <summary>The formula, for example =B2&gt;C2.</summary>
 		public string Formula { get; private set; }
 
-		/// <summary>Sets the formula (the address is where its relative references are taken from).</summary>
+		/// <summary>Sets the formula (the address is where its relative references are taken from); text that doesn't parse as a cell formula throws.</summary>
 		public void SetFormula(string formula, string address)
 		{
+			Excel.Formula.Parse(formula, CellReferenceMode.A1);
 			this.Formula = formula;
 		}
 	}

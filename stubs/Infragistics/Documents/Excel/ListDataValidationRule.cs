@@ -8,9 +8,10 @@ namespace Infragistics.Documents.Excel
 		/// <summary>Whether the cell shows a drop down of the allowed values.</summary>
 		public bool ShowDropdown { get; set; } = true;
 
-		/// <summary>Sets the formula of the allowed values (the address is where relative references are taken from).</summary>
+		/// <summary>Sets the formula of the allowed values (the address is where relative references are taken from); text that doesn't parse as a cell formula throws.</summary>
 		public void SetValuesFormula(string valuesFormula, string address)
 		{
+			Formula.Parse(valuesFormula, CellReferenceMode.A1);
 			this.ValuesFormula = valuesFormula;
 		}
 	}

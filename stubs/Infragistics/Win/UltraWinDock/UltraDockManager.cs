@@ -255,10 +255,12 @@ namespace Infragistics.Win.UltraWinDock
 			get { return this.HostControls<AutoHideControl>().FirstOrDefault(c => c.Owner == this); }
 		}
 
-		/// <summary>Maps each dock area to the docking area control holding its windows (or, for an area whose panes are all unpinned, a free one on its side); the windows then take the caption's room.</summary>
-		private void Attach()
+		/// <summary>Maps each dock area to the docking area control holding its windows (or, for an area whose panes are all unpinned, a free one on its side; an added area, the one made for it); the windows then take the caption's room.</summary>
+		private void Attach(DockAreaPane added = null, WindowDockingArea made = null)
 		{
 			this.areaControls.Clear();
+			if (made != null)
+				this.areaControls[added] = made;
 			List<WindowDockingArea> areas = this.HostControls<WindowDockingArea>().Where(a => a.Owner == this || a.Owner == null).ToList();
 			foreach (DockAreaPane area in this.dockAreas)
 			{
@@ -308,9 +310,10 @@ namespace Infragistics.Win.UltraWinDock
 		{
 			if (this.initializing || this.HostControl == null)
 				return;
+			WindowDockingArea control = null;
 			if (!area.ControlPanes.Any(p => p.DockableWindow != null))
 			{
-				WindowDockingArea control = new WindowDockingArea { Owner = this, Dock = SideOf(area.DockedLocation, null) };
+				control = new WindowDockingArea { Owner = this, Dock = SideOf(area.DockedLocation, null) };
 				foreach (DockableControlPane pane in area.ControlPanes.Where(p => p.Control != null))
 				{
 					DockableWindow window = new DockableWindow { Owner = this };
@@ -325,7 +328,7 @@ namespace Infragistics.Win.UltraWinDock
 				if (index >= 0)
 					this.HostControl.Controls.SetChildIndex(control, index);
 			}
-			this.Attach();
+			this.Attach(area, control);
 			foreach (DockableControlPane pane in area.ControlPanes)
 				this.OnInitializePane(pane);
 			this.PerformLayout();
@@ -412,13 +415,14 @@ namespace Infragistics.Win.UltraWinDock
 						tabArea.Height = size;
 					tabArea.Invalidate();
 				}
+				// The areas are shown or hidden first, so that each is laid out in the room the others leave.
+				foreach (KeyValuePair<DockAreaPane, WindowDockingArea> entry in this.areaControls)
+					entry.Value.Visible = entry.Key.IsShownDocked;
 				foreach (KeyValuePair<DockAreaPane, WindowDockingArea> entry in this.areaControls)
 				{
 					WindowDockingArea control = entry.Value;
 					control.TabStrips.Clear();
-					bool shown = entry.Key.IsShownDocked;
-					control.Visible = shown;
-					if (shown)
+					if (entry.Key.IsShownDocked)
 						this.LayoutPane(control, entry.Key, control.ClientRectangle);
 					control.Invalidate();
 				}

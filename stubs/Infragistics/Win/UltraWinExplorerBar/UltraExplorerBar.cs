@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): an explorer bar (drawn plainly: the selected group's container, or else its items, fill the bar above a strip of group headers; a click on a header selects its group, on an item raises ItemClick).
+// Stand-in for the vendor control library (not its code): an explorer bar (drawn plainly: in the ExplorerBar style every group one below another, see UltraExplorerBar.ExplorerBarStyle.cs; in the others the selected group's container, or else its items, beside the group headers, a click on a header selecting its group; a click on an item raises ItemClick).
 using System;
 using System.ComponentModel;
 using System.Drawing;
@@ -6,7 +6,7 @@ using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinExplorerBar
 {
-	public class UltraExplorerBar : Control, ISupportInitialize
+	public partial class UltraExplorerBar : Control, ISupportInitialize
 	{
 		/// <summary>The height of a group's header (half as high again under touch metrics).</summary>
 		private int HeaderHeight
@@ -20,19 +20,19 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		{
 			this.groups = new UltraExplorerBarGroupsCollection(this);
 			this.SetStyle(ControlStyles.ResizeRedraw, true);
-			this.itemScrollBar.ValueChanged += (sender, e) => this.Invalidate();
+			this.itemScrollBar.ValueChanged += (sender, e) => { this.PerformLayout(); this.Invalidate(); };
 			this.Controls.Add(this.itemScrollBar);
 		}
 
 		/// <summary>Scrolls the selected group's items where they don't all fit its area.</summary>
 		private readonly VScrollBar itemScrollBar = new VScrollBar { Visible = false };
 
-		/// <summary>Shows the item scroll bar at the right of the items' area while the selected group's items are higher than it.</summary>
+		/// <summary>Shows the item scroll bar at the right of the items' area while the selected group's items are higher than it (in the ExplorerBar style, of the bar while all groups are).</summary>
 		private void UpdateItemScroll()
 		{
 			UltraExplorerBarGroup selected = this.SelectedGroup;
-			Rectangle area = this.ContentBounds;
-			int needed = selected != null && !selected.HasContainer ? selected.Items.Count * ItemHeight + 8 : 0;
+			Rectangle area = this.IsExplorerBarStyle ? this.ClientRectangle : this.ContentBounds;
+			int needed = this.IsExplorerBarStyle ? this.StackedHeight : selected != null && !selected.HasContainer ? selected.Items.Count * ItemHeight + 8 : 0;
 			bool scroll = area.Height > 0 && needed > area.Height;
 			if (scroll)
 			{
@@ -362,11 +362,13 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		/// <summary>
 		/// The group's header. In the Listbar style the headers down to the selected group's stand at the top and the others at
 		/// the bottom, its items or container between them; in the Toolbox styles the headers stand one after another from the
-		/// top, the selected group's items or container (as high as they need) right below its header; otherwise all headers
-		/// stand in a strip at the bottom.
+		/// top, the selected group's items or container (as high as they need) right below its header; in the ExplorerBar style
+		/// every group stands one below another (GetStackedHeaderBounds); otherwise all headers stand in a strip at the bottom.
 		/// </summary>
 		private Rectangle GetHeaderBounds(int index)
 		{
+			if (this.IsExplorerBarStyle)
+				return this.GetStackedHeaderBounds(index);
 			int selected = this.groups.IndexOf(this.SelectedGroup);
 			int top = this.ClientSize.Height - this.HeadersHeight(index, this.groups.Count);
 			if (this.IsStacked && index <= selected)
@@ -414,19 +416,21 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		protected override void OnLayout(LayoutEventArgs levent)
 		{
 			base.OnLayout(levent);
-			UltraExplorerBarGroup selected = this.SelectedGroup;
-			Rectangle area = this.ContentBounds;
+			this.UpdateItemScroll();
 			foreach (Control control in this.Controls)
 			{
 				UltraExplorerBarContainerControl container = control as UltraExplorerBarContainerControl;
 				if (container == null)
 					continue;
-				bool shown = selected != null && selected.HasContainer && selected.Container == container;
+				Rectangle area = Rectangle.Empty;
+				foreach (UltraExplorerBarGroup group in this.groups)
+					if (group.HasContainer && group.Container == container)
+						area = this.GetContentBounds(group);
+				bool shown = area.Height > 0;
 				container.Visible = shown;
 				if (shown)
 					container.Bounds = area;
 			}
-			this.UpdateItemScroll();
 		}
 
 		protected override void OnPaint(PaintEventArgs e)
@@ -438,22 +442,24 @@ namespace Infragistics.Win.UltraWinExplorerBar
 				if (header.Height == 0)
 					continue;
 				UltraExplorerBarGroup group = this.groups[i];
-				e.Graphics.FillRectangle(group == this.SelectedGroup ? SystemBrushes.ControlDark : SystemBrushes.Control, header);
+				e.Graphics.FillRectangle(group == this.SelectedGroup && !this.IsExplorerBarStyle ? SystemBrushes.ControlDark : SystemBrushes.Control, header);
 				e.Graphics.DrawRectangle(SystemPens.ControlDarkDark, header.X, header.Y, header.Width - 1, header.Height - 1);
 				TextRenderer.DrawText(e.Graphics, group.Text, this.Font, header, this.ForeColor, TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
 			}
-			UltraExplorerBarGroup selected = this.SelectedGroup;
-			if (selected != null && !selected.HasContainer)
+			this.UpdateItemScroll();
+			foreach (UltraExplorerBarGroup selected in this.groups)
 			{
-				this.UpdateItemScroll();
-				e.Graphics.SetClip(this.ContentBounds);
+				Rectangle content = this.GetContentBounds(selected);
+				if (selected.HasContainer || content.Height == 0)
+					continue;
+				e.Graphics.SetClip(content);
 				for (int i = 0; i < selected.Items.Count; i++)
-					this.DrawItem(e.Graphics, selected.Items[i], this.GetItemBounds(i));
+					this.DrawItem(e.Graphics, selected.Items[i], this.GetItemBounds(selected, i));
 				// The active item shows a focus rectangle while the bar has focus, unless the draw filter takes over the focus phase.
 				int active = this.activeItem == null ? -1 : selected.Items.IndexOf(this.activeItem);
 				if (this.Focused && active >= 0)
 				{
-					Rectangle focus = this.GetItemBounds(active);
+					Rectangle focus = this.GetItemBounds(selected, active);
 					UIElementDrawParams drawParams = new UIElementDrawParams { Graphics = e.Graphics, Element = this.UIElement, ElementDrawingRect = focus, DrawPhase = DrawPhase.BeforeDrawFocus };
 					if (this.DrawFilter == null || (this.DrawFilter.GetPhasesToFilter(ref drawParams) & DrawPhase.BeforeDrawFocus) == 0 || !this.DrawFilter.DrawElement(DrawPhase.BeforeDrawFocus, ref drawParams))
 						ControlPaint.DrawFocusRectangle(e.Graphics, Rectangle.Inflate(focus, -2, -2));
@@ -509,12 +515,12 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 22); }
 		}
 
-		/// <summary>The line of the selected group's item (a group without a container lists its items from the top, less what they are scrolled by).</summary>
-		private Rectangle GetItemBounds(int index)
+		/// <summary>The line of a shown group's item (a group without a container lists its items from the top of its content, less what they are scrolled by).</summary>
+		private Rectangle GetItemBounds(UltraExplorerBarGroup group, int index)
 		{
-			int scrolled = this.itemScrollBar.Visible ? this.itemScrollBar.Value : 0;
+			int scrolled = this.itemScrollBar.Visible && !this.IsExplorerBarStyle ? this.itemScrollBar.Value : 0;
 			int width = this.ClientSize.Width - 8 - (this.itemScrollBar.Visible ? this.itemScrollBar.Width : 0);
-			return new Rectangle(8, this.ContentBounds.Y + index * ItemHeight + 4 - scrolled, Math.Max(0, width), ItemHeight);
+			return new Rectangle(8, this.GetContentBounds(group).Y + index * ItemHeight + 4 - scrolled, Math.Max(0, width), ItemHeight);
 		}
 
 		protected override void OnMouseDown(MouseEventArgs e)
@@ -527,16 +533,22 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			{
 				if (this.GetHeaderBounds(i).Contains(e.Location))
 				{
-					this.SelectedGroup = this.groups[i];
+					if (this.IsExplorerBarStyle)
+						this.ToggleExpanded(this.groups[i]);
+					else
+						this.SelectedGroup = this.groups[i];
 					return;
 				}
 			}
-			UltraExplorerBarGroup selected = this.SelectedGroup;
-			if (selected == null || selected.HasContainer || e.Button != MouseButtons.Left || !this.ContentBounds.Contains(e.Location))
+			UltraExplorerBarGroup selected = null;
+			foreach (UltraExplorerBarGroup group in this.groups)
+				if (!group.HasContainer && this.GetContentBounds(group).Contains(e.Location))
+					selected = group;
+			if (selected == null || e.Button != MouseButtons.Left)
 				return;
 			for (int i = 0; i < selected.Items.Count; i++)
 			{
-				if (!this.GetItemBounds(i).Contains(e.Location))
+				if (!this.GetItemBounds(selected, i).Contains(e.Location))
 					continue;
 				this.ActiveItem = selected.Items[i];
 				if (this.ItemClick != null)

@@ -83,7 +83,19 @@ namespace Infragistics.Win.UltraWinExplorerBar
 
 		/// <summary>Whether the caller gave the group its container (a made one counts once it holds controls).</summary>
 		private bool containerAssigned;
-		public bool Expanded { get; set; } = true;
+		private bool expanded = true;
+
+		/// <summary>Whether the group shows its items or container below its header (ExplorerBar style); a change lays its bar out again.</summary>
+		public bool Expanded
+		{
+			get { return this.expanded; }
+			set
+			{
+				this.expanded = value;
+				if (this.Bar != null)
+					this.Bar.OnGroupsChanged();
+			}
+		}
 
 		/// <summary>Whether the group shows its container: one given to it, or one made on use that holds controls. A container
 		/// only made by reading Container (a property grid reads it) and left empty leaves the group showing its items.</summary>

@@ -1,6 +1,6 @@
 // Stand-in for the vendor control library (not its code): the grid's card view (the rest of the grid is in UltraGrid.cs). A band
 // whose CardView is on shows its rows as cards in a card area (UltraGridCardArea) that takes as many of the grid's lines as it is
-// high: a caption, then a label/value line a shown column. A click on a card makes its row active (and selected where a click selects rows), a click on a value
+// high: a caption, then a label/value line a shown column (MergedLabels: values only, the labels once at the area's left). A click on a card makes its row active (and selected where a click selects rows), a click on a value
 // edits the cell as in a row, the caption button of a Compressed card compresses or expands it, a label's right edge sizes the
 // labels (where AllowLabelSizing), and cards that overflow the area scroll by the card scroll bar or the mouse wheel.
 using System;
@@ -119,9 +119,9 @@ namespace Infragistics.Win.UltraWinGrid
 			int top;
 			UltraGridCardArea.Card card;
 			UltraGridCardArea area = this.GetCardAreaAt(point, out top, out card);
-			if (card == null || !area.Band.CardSettings.AllowLabelSizing)
+			if (area == null || !area.Band.CardSettings.AllowLabelSizing)
 				return null;
-			foreach (KeyValuePair<UltraGridColumn, Rectangle> label in card.Labels)
+			foreach (KeyValuePair<UltraGridColumn, Rectangle> label in card != null ? card.Labels : area.Labels)
 			{
 				Rectangle bounds = Moved(label.Value, top);
 				if (point.Y >= bounds.Top && point.Y < bounds.Bottom && Math.Abs(point.X - bounds.Right) <= 3)
@@ -196,7 +196,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (this.labelSizingBand != null)
 			{
 				int left = this.RowIndent(this.labelSizingBand);
-				UltraGridCardArea.Card card = this.GetLines().OfType<UltraGridCardArea>().Where(a => a.Band == this.labelSizingBand).SelectMany(a => a.Cards).FirstOrDefault(c => c.Bounds.Left <= e.X + this.labelSizingOffset && c.Bounds.Right > e.X);
+				UltraGridCardArea.Card card = this.labelSizingBand.CardSettings.Style == CardStyle.MergedLabels ? null : this.GetLines().OfType<UltraGridCardArea>().Where(a => a.Band == this.labelSizingBand).SelectMany(a => a.Cards).FirstOrDefault(c => c.Bounds.Left <= e.X + this.labelSizingOffset && c.Bounds.Right > e.X);
 				if (card != null)
 					left = card.Bounds.Left;
 				this.labelSizingBand.CardSettings.LabelWidth = Math.Max(20, e.X + this.labelSizingOffset - left - 1);
@@ -274,10 +274,16 @@ namespace Infragistics.Win.UltraWinGrid
 				graphics.FillRectangle(back, Moved(area.Bounds, top));
 			TextFormatFlags flags = TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix;
 			Color cellBack = pick(o => o.CellAppearance, a => a.BackColor, SystemColors.Window);
-			bool merged = band.CardSettings.Style == CardStyle.MergedLabels;
 			// The labels take the band's, else the layout's header appearance (colours, bold ...).
 			Color labelBack = pick(o => o.HeaderAppearance, a => a.BackColor, SystemColors.Control);
 			Font labelFont = new[] { band.Override.HeaderAppearance, layout.HeaderAppearance }.Select(a => AppearancePainting.CreateFont(this.Font, a.FontData)).FirstOrDefault(f => f != null);
+			Color labelFore = pick(o => o.HeaderAppearance, a => a.ForeColor, SystemColors.ControlText);
+			foreach (KeyValuePair<UltraGridColumn, Rectangle> label in area.Labels)
+			{
+				using (Brush back = new SolidBrush(labelBack))
+					graphics.FillRectangle(back, Moved(label.Value, top));
+				TextRenderer.DrawText(graphics, label.Key.Header.Caption, labelFont ?? this.Font, Rectangle.Inflate(Moved(label.Value, top), -3, 0), labelFore, flags);
+			}
 			foreach (UltraGridCardArea.Card card in area.Cards)
 			{
 				Rectangle bounds = Moved(card.Bounds, top);
@@ -305,20 +311,17 @@ namespace Infragistics.Win.UltraWinGrid
 					}
 					TextRenderer.DrawText(graphics, UltraGridCardArea.CaptionText(card.Row), this.Font, text, captionFore, flags);
 				}
-				if (merged && card.Labels.Count > 0)
-					using (Brush back = new SolidBrush(labelBack))
-						graphics.FillRectangle(back, Rectangle.Union(Moved(card.Labels[0].Value, top), Moved(card.Labels[card.Labels.Count - 1].Value, top)));
-				for (int i = 0; i < card.Labels.Count; i++)
+				for (int i = 0; i < card.Values.Count; i++)
 				{
-					Rectangle label = Moved(card.Labels[i].Value, top);
 					Rectangle value = Moved(card.Values[i].Value, top);
-					if (!merged)
+					if (i < card.Labels.Count)
 					{
+						Rectangle label = Moved(card.Labels[i].Value, top);
 						using (Brush back = new SolidBrush(labelBack))
 							graphics.FillRectangle(back, label);
 						graphics.DrawRectangle(SystemPens.ControlDark, label.X, label.Y, label.Width - 1, label.Height - 1);
+						TextRenderer.DrawText(graphics, card.Labels[i].Key.Header.Caption, labelFont ?? this.Font, Rectangle.Inflate(label, -3, 0), labelFore, flags);
 					}
-					TextRenderer.DrawText(graphics, card.Labels[i].Key.Header.Caption, labelFont ?? this.Font, Rectangle.Inflate(label, -3, 0), pick(o => o.HeaderAppearance, a => a.ForeColor, SystemColors.ControlText), flags);
 					UltraGridCell cell = card.Row.Cells[card.Values[i].Key];
 					bool cellSelected = this.selected.Cells.Contains(cell);
 					if (cellSelected)

@@ -1,6 +1,7 @@
 // Stand-in for the vendor control library (not its code): the check boxes of column headers (the rest of the grid is in
 // UltraGrid.cs). A header shows one where its, else its band's, else the layout's HeaderCheckBoxVisibility is Always, or is
-// WhenUsingCheckEditor and the column's cells are check boxes; it sits at the header's left (at its right for Right alignment).
+// WhenUsingCheckEditor and the column's cells are check boxes; it sits at the header's left, right or middle, or above or below the caption
+// (HeaderCheckBoxAlignment).
 // For a column of check box cells the header's box is checked when all the cells it synchronizes with are (indeterminate when
 // some are), and a click checks or unchecks them all (SetHeaderCheckedState): the band's cells (Band) or those of the header's
 // rows collection (RowsCollection); another column's header box, or one synchronized with no cells (None), keeps its own check.
@@ -31,16 +32,51 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			if (!this.ShowsHeaderCheckBox(column))
 				return null;
-			HeaderCheckBoxAlignment alignment = column.Band.Override.HeaderCheckBoxAlignment;
-			if (alignment == HeaderCheckBoxAlignment.Default)
-				alignment = this.displayLayout.Override.HeaderCheckBoxAlignment;
+			HeaderCheckBoxAlignment alignment = this.HeaderCheckBoxAlignmentOf(column.Band);
 			int size = this.GlyphSize;
 			int top = header.Y + (header.Height - size) / 2;
+			int center = header.X + (header.Width - size) / 2;
+			if (alignment == HeaderCheckBoxAlignment.Center)
+				return new Rectangle(center, top, size, size);
+			if (alignment == HeaderCheckBoxAlignment.Top || alignment == HeaderCheckBoxAlignment.Bottom)
+				return new Rectangle(center, header.Y + (header.Height / 2 - size) / 2 + (alignment == HeaderCheckBoxAlignment.Bottom ? header.Height / 2 : 0), size, size);
 			if (alignment != HeaderCheckBoxAlignment.Right)
 				return new Rectangle(header.X + 3, top, size, size);
 			Rectangle? filterButton = this.FilterButtonRect(column, header);
 			int right = filterButton.HasValue ? filterButton.Value.Left - 2 : header.Right - (this.AllowsRowSummaries(column) ? this.LineHeight : 3);
 			return new Rectangle(right - size, top, size, size);
+		}
+
+		private HeaderCheckBoxAlignment HeaderCheckBoxAlignmentOf(UltraGridBand band)
+		{
+			return band.Override.HeaderCheckBoxAlignment != HeaderCheckBoxAlignment.Default ? band.Override.HeaderCheckBoxAlignment : this.displayLayout.Override.HeaderCheckBoxAlignment;
+		}
+
+		/// <summary>Whether a header of the band shows its check box above or below its caption (the headers then take two lines at least).</summary>
+		private bool StacksHeaderCheckBoxes(UltraGridBand band)
+		{
+			HeaderCheckBoxAlignment alignment = this.HeaderCheckBoxAlignmentOf(band);
+			return (alignment == HeaderCheckBoxAlignment.Top || alignment == HeaderCheckBoxAlignment.Bottom) && band.Columns.Cast<UltraGridColumn>().Any(c => !c.Hidden && this.ShowsHeaderCheckBox(c));
+		}
+
+		/// <summary>The caption takes the header's room beside its check box: right of it (Left, Center), left of it (Right), below it (Top) or above it (Bottom).</summary>
+		private void PlaceHeaderCaption(UltraGridColumn column, Rectangle box, ref Rectangle text, ref int right)
+		{
+			switch (this.HeaderCheckBoxAlignmentOf(column.Band))
+			{
+				case HeaderCheckBoxAlignment.Right:
+					right = box.Left - 2;
+					break;
+				case HeaderCheckBoxAlignment.Top:
+					text = Rectangle.FromLTRB(text.Left, box.Bottom, text.Right, text.Bottom);
+					break;
+				case HeaderCheckBoxAlignment.Bottom:
+					text = Rectangle.FromLTRB(text.Left, text.Top, text.Right, box.Top);
+					break;
+				default:
+					text.X = box.Right + 3;
+					break;
+			}
 		}
 
 		/// <summary>The cells the header's check box checks: those of the band, of the rows collection, or none.</summary>

@@ -4,7 +4,7 @@
 // nothing, Single the one row, Default and Extended add or drop the row with Ctrl (with the row last clicked) and take the rows from the
 // last one clicked with Shift.
 // Cells are selected by clicks where the click selects cells, or where the layout allows multi-cell operations: Shift+click takes the
-// block from the last cell clicked, and a drag the block from the cell pressed.
+// block from the last cell clicked. A drag takes the block from the cell pressed wherever the click selects or edits cells.
 using System;
 using System.Drawing;
 using System.Linq;
@@ -40,9 +40,14 @@ namespace Infragistics.Win.UltraWinGrid
 		private bool SelectsCellsByClick(UltraGridColumn column)
 		{
 			CellClickAction action = this.GetCellClickAction(column);
+			return this.SelectsCellsByDrag(column) && (action == CellClickAction.CellSelect || this.displayLayout.Override.AllowMultiCellOperations != AllowMultiCellOperation.None);
+		}
+
+		/// <summary>Whether a drag from the column's cells selects cells: a click on them selects or edits the cell (not its row) and the band's SelectTypeCell allows several cells.</summary>
+		private bool SelectsCellsByDrag(UltraGridColumn column)
+		{
 			SelectType type = this.GetSelectTypeCell(column.Band);
-			return type != SelectType.None && type != SelectType.Single
-				&& (action == CellClickAction.CellSelect || (action != CellClickAction.RowSelect && this.displayLayout.Override.AllowMultiCellOperations != AllowMultiCellOperation.None));
+			return type != SelectType.None && type != SelectType.Single && this.GetCellClickAction(column) != CellClickAction.RowSelect;
 		}
 
 		/// <summary>A left press on a row selector makes its row active and selects it; false elsewhere.</summary>

@@ -1,4 +1,5 @@
-// Stand-in for the vendor control library (not its code): the colours of the grid's highlighted rows and cells (the rest of the grid is in UltraGrid.cs).
+// Stand-in for the vendor control library (not its code): the colours and fonts of the grid's highlighted rows and cells (the rest of the grid is in UltraGrid.cs).
+using System.Collections.Generic;
 using System.Drawing;
 using System.Linq;
 
@@ -13,6 +14,19 @@ namespace Infragistics.Win.UltraWinGrid
 		/// </summary>
 		private Color SelectionColor(UltraGridCell cell, bool rowHighlighted, bool back)
 		{
+			Color color = this.SelectionAppearances(cell, rowHighlighted).Select(a => back ? a.BackColor : a.ForeColor).FirstOrDefault(c => !c.IsEmpty);
+			return !color.IsEmpty ? color : back ? SystemColors.Highlight : SystemColors.HighlightText;
+		}
+
+		/// <summary>The font of a highlighted cell's text: the font as the first of those appearances that sets font data (bold ...) changes it; null where none does.</summary>
+		private Font SelectionFont(UltraGridCell cell, bool rowHighlighted, Font font)
+		{
+			return this.SelectionAppearances(cell, rowHighlighted).Select(a => AppearancePainting.CreateFont(font, a.FontData)).FirstOrDefault(f => f != null);
+		}
+
+		/// <summary>The appearances that highlight the cell, first to last (as SelectionColor takes them).</summary>
+		private IEnumerable<Appearance> SelectionAppearances(UltraGridCell cell, bool rowHighlighted)
+		{
 			UltraGridRow row = cell.Row;
 			UltraGridOverride own = row.Band.Override, layout = this.displayLayout.Override;
 			bool cellSelected = this.selected.Cells.Contains(cell), rowSelected = rowHighlighted && this.selected.Rows.Contains(row);
@@ -24,8 +38,7 @@ namespace Infragistics.Win.UltraWinGrid
 				rowSelected ? own.SelectedRowAppearance : null,
 				rowSelected ? layout.SelectedRowAppearance : null,
 			};
-			Color color = appearances.Where(a => a != null).Select(a => back ? a.BackColor : a.ForeColor).FirstOrDefault(c => !c.IsEmpty);
-			return !color.IsEmpty ? color : back ? SystemColors.Highlight : SystemColors.HighlightText;
+			return appearances.Where(a => a != null);
 		}
 	}
 }

@@ -1148,6 +1148,8 @@ namespace Infragistics.Win.UltraWinGrid
 				if (wrap || rows.Band.Columns.Cast<UltraGridColumn>().Any(c => !TextOrientationInfo.Horizontal.Equals(c.Header.TextOrientationResolved)))
 					foreach (KeyValuePair<UltraGridColumn, Rectangle> cell in this.GetCellBounds(rows.Band, 0))
 						headerLines = Math.Max(headerLines, this.CaptionLines(cell.Key.Header, cell.Value.Width, wrap));
+				if (this.StacksHeaderCheckBoxes(rows.Band))
+					headerLines = Math.Max(headerLines, 2);
 				for (int headerLine = headerLines; headerLine > 0; headerLine--)
 					lines.Add(rows);
 			}
@@ -1520,12 +1522,15 @@ namespace Infragistics.Win.UltraWinGrid
 			this.Invalidate();
 		}
 
-		/// <summary>Draws the background picture, the rows and their lines (OnPaint fades them by the layout's alpha level).</summary>
+		/// <summary>Draws the layout's back colour and background picture, the rows and their lines (OnPaint fades them by the layout's alpha level).</summary>
 		private void PaintGrid(PaintEventArgs e)
 		{
 			this.SyncUIElement();
 			this.linesWidth = 0;
 			base.OnPaint(e);
+			if (!this.displayLayout.Appearance.BackColor.IsEmpty && this.displayLayout.Appearance.BackColorAlpha != Alpha.Transparent)
+				using (Brush layoutBack = new SolidBrush(this.displayLayout.Appearance.BackColor))
+					e.Graphics.FillRectangle(layoutBack, this.ClientRectangle);
 			this.DrawImageBackground(e.Graphics);
 			List<object> lines = this.GetLines();
 			// The vertical scroll bar comes or goes before the columns are laid out beside it.
@@ -1642,7 +1647,7 @@ namespace Infragistics.Win.UltraWinGrid
 						}
 						if (filterButton.HasValue)
 							ControlPaint.DrawComboButton(e.Graphics, filterButton.Value, this.ColumnFiltersOf(captionRows)[bounds.Key].FilterConditions.Count > 0 ? ButtonState.Pushed : ButtonState.Normal);
-						// A header check box takes the caption's left (or its right end).
+						// A header check box takes its place in the header, the caption beside it.
 						Rectangle? headerCheck = this.HeaderCheckBoxRect(bounds.Key, cellBounds);
 						if (headerCheck.HasValue)
 						{
@@ -1650,10 +1655,7 @@ namespace Infragistics.Win.UltraWinGrid
 							e.Graphics.IntersectClip(cellBounds);
 							this.DrawHeaderCheckBox(e.Graphics, bounds.Key.Header, captionRows, headerCheck.Value);
 							e.Graphics.Restore(unclipped);
-							if (headerCheck.Value.X > cellBounds.X + 3)
-								right = headerCheck.Value.Left - 2;
-							else
-								textBounds.X = headerCheck.Value.Right + 3;
+							this.PlaceHeaderCaption(bounds.Key, headerCheck.Value, ref textBounds, ref right);
 						}
 						// A draw filter may draw on the header, in place of its sort indicator's element (BeforeDrawForeground) and of its caption's text element where it returns true for that.
 						HeaderUIElement headerElement = new HeaderUIElement(this.displayLayout.UIElement, bounds.Key.Header) { Rect = cellBounds };
@@ -1813,7 +1815,10 @@ namespace Infragistics.Win.UltraWinGrid
 					HAlign align = new[] { cell.HasAppearance ? cell.Appearance : null, bounds.Key.HasCellAppearance ? bounds.Key.CellAppearance : null, band.Override.CellAppearance, this.displayLayout.Override.CellAppearance }
 						.Select(a => a == null ? HAlign.Default : a.TextHAlign).FirstOrDefault(a => a != HAlign.Default);
 					TextFormatFlags alignFlags = align == HAlign.Right ? TextFormatFlags.Right : align == HAlign.Center ? TextFormatFlags.HorizontalCenter : TextFormatFlags.Left;
-					TextRenderer.DrawText(e.Graphics, cell.Text, cellFont ?? this.Font, textBounds, CellAlphaColor(cell, a => a.ForegroundAlpha, this.FilteredCellTextColor(e.Graphics, cell, textBounds, highlighted ? this.SelectionColor(cell, rowActive, false) : fore)), (cellBounds.Height > this.LineHeight && bounds.Key.CellMultiLineResolved == DefaultableBoolean.True ? (flags & ~TextFormatFlags.SingleLine) | TextFormatFlags.WordBreak : flags) | alignFlags);
+					Font selectionFont = highlighted ? this.SelectionFont(cell, rowActive, cellFont ?? this.Font) : null;
+					TextRenderer.DrawText(e.Graphics, cell.Text, selectionFont ?? cellFont ?? this.Font, textBounds, CellAlphaColor(cell, a => a.ForegroundAlpha, this.FilteredCellTextColor(e.Graphics, cell, textBounds, highlighted ? this.SelectionColor(cell, rowActive, false) : fore)), (cellBounds.Height > this.LineHeight && bounds.Key.CellMultiLineResolved == DefaultableBoolean.True ? (flags & ~TextFormatFlags.SingleLine) | TextFormatFlags.WordBreak : flags) | alignFlags);
+					if (selectionFont != null)
+						selectionFont.Dispose();
 					if (inError)
 						DrawDataErrorMark(e.Graphics, cellBounds);
 				}
@@ -2529,7 +2534,7 @@ namespace Infragistics.Win.UltraWinGrid
 			{
 				checks[i] = !checks[i];
 				changed = true;
-			});
+			}, editor.CheckedListSettings.CheckBoxAlignment);
 			menu.Closed += (s, e) =>
 			{
 				if (e.CloseReason == ToolStripDropDownCloseReason.ItemClicked)
@@ -3003,10 +3008,10 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The cell a Shift+click range starts from: the cell of the last click without Shift.</summary>
 		private UltraGridCell cellRangeAnchor;
 
-		/// <summary>A click without Shift on a cell-selecting column starts a new range there; true where a range of several cells was selected (the click clears it).</summary>
+		/// <summary>A click without Shift on a column whose cells a drag selects starts a new range there; true where a range of several cells was selected (the click clears it).</summary>
 		private bool RangeSelected(UltraGridCell cell)
 		{
-			if (!this.SelectsCellsByClick(cell.Column))
+			if (!this.SelectsCellsByDrag(cell.Column))
 				return false;
 			this.cellRangeAnchor = this.cellDragAnchor = cell;
 			return this.selected.Cells.Count > 1;

@@ -116,10 +116,10 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
-		/// <summary>Makes the column as wide as its caption (with room for the header's buttons) and its cells' texts in the rows.</summary>
+		/// <summary>Makes the column as wide as its caption (with room for the header's buttons) where the band shows column headers, and its cells' texts in the rows.</summary>
 		internal static void AutoResizeColumn(UltraGrid grid, UltraGridColumn column, System.Collections.Generic.List<UltraGridRow> rows)
 		{
-			int width = System.Windows.Forms.TextRenderer.MeasureText(column.Header.Caption ?? string.Empty, grid.Font).Width + 18 + grid.LineHeight;
+			int width = !column.Band.ColHeadersVisible ? 0 : System.Windows.Forms.TextRenderer.MeasureText(column.Header.Caption ?? string.Empty, grid.Font).Width + 18 + grid.LineHeight;
 			foreach (UltraGridRow row in rows)
 				width = System.Math.Max(width, System.Windows.Forms.TextRenderer.MeasureText(row.Cells[column].Text ?? string.Empty, grid.Font).Width + 8);
 			column.Width = System.Math.Max(width, grid.OptionSetWidth(column));

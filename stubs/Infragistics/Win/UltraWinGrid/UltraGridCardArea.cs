@@ -1,5 +1,5 @@
 // Stand-in for the vendor control library (not its code): the grid's own layout of a card view band's rows (no vendor type):
-// one card a row, in rows of cards (columns filled top to bottom that scroll sideways where the rows are limited), as set by the band's CardSettings (Style, Width, LabelWidth, AutoFit,
+// one card a row (the MergedLabels style shows the labels once at the area's left), in rows of cards (columns filled top to bottom that scroll sideways where the rows are limited), as set by the band's CardSettings (Style, Width, LabelWidth, AutoFit,
 // ShowCaption, MaxCardAreaRows/Cols, CardScrollbars) and Override.CardSpacing. Bounds are relative to the area's top.
 using System;
 using System.Collections.Generic;
@@ -31,6 +31,8 @@ namespace Infragistics.Win.UltraWinGrid
 		internal int LineCount { get; private set; }
 		internal int LabelWidth { get; private set; }
 		internal readonly List<Card> Cards = new List<Card>();
+		/// <summary>The labels of the MergedLabels style: once a row of cards, in one label area at the area's left (the cards hold only values).</summary>
+		internal readonly List<KeyValuePair<UltraGridColumn, Rectangle>> Labels = new List<KeyValuePair<UltraGridColumn, Rectangle>>();
 		/// <summary>The rows of every card, shown or scrolled out of view, in card order.</summary>
 		internal readonly List<UltraGridRow> CardRows = new List<UltraGridRow>();
 		internal int RowsPerColumn { get; private set; }
@@ -71,14 +73,18 @@ namespace Infragistics.Win.UltraWinGrid
 			int spacing = band.Override.CardSpacing > 0 ? band.Override.CardSpacing : layoutOverride.CardSpacing > 0 ? layoutOverride.CardSpacing : 6;
 			area.LabelWidth = settings.LabelWidth > 0 ? settings.LabelWidth
 				: columns.Select(c => TextRenderer.MeasureText(c.Header.Caption ?? string.Empty, font).Width + 10).DefaultIfEmpty(60).Max();
-			int cardWidth = Math.Max(settings.Width > 0 ? settings.Width : area.LabelWidth + 150, area.LabelWidth + 20);
+			bool merged = settings.Style == CardStyle.MergedLabels;
+			int cardLabel = merged ? 0 : area.LabelWidth;
+			int cardsLeft = merged ? left + 1 + area.LabelWidth : left;
+			width -= cardsLeft - left;
+			int cardWidth = Math.Max(settings.Width > 0 ? settings.Width : cardLabel + 150, cardLabel + 20);
 			int visible = Math.Max(1, (width - spacing) / (cardWidth + spacing));
 			if (settings.MaxCardAreaCols > 0)
 				visible = Math.Min(visible, settings.MaxCardAreaCols);
 			if (settings.AutoFit)
 			{
 				visible = Math.Min(visible, count);
-				cardWidth = Math.Max(area.LabelWidth + 20, (width - spacing * (visible + 1)) / visible);
+				cardWidth = Math.Max(cardLabel + 20, (width - spacing * (visible + 1)) / visible);
 			}
 			bool caption = settings.ShowCaption || settings.Style == CardStyle.Compressed;
 			// A card: its caption line, then a label/value line a shown column (none while compressed; VariableHeight leaves out empty values).
@@ -103,15 +109,18 @@ namespace Infragistics.Win.UltraWinGrid
 				int column = area.ColumnOf(i);
 				int y = columnHeights[column] + spacing;
 				if (column >= area.FirstColumn && column < area.FirstColumn + area.VisibleColumns)
-					area.Cards.Add(area.LayOutCard(area.CardRows[i], cardLines[i], new Rectangle(left + spacing + (column - area.FirstColumn) * (cardWidth + spacing), y, cardWidth, heights[i]), caption, lineHeight, settings.Style == CardStyle.Compressed));
+					area.Cards.Add(area.LayOutCard(area.CardRows[i], cardLines[i], new Rectangle(cardsLeft + spacing + (column - area.FirstColumn) * (cardWidth + spacing), y, cardWidth, heights[i]), caption, lineHeight, settings.Style == CardStyle.Compressed, cardLabel));
 				columnHeights[column] = y + heights[i];
 			}
+			if (merged)
+				foreach (Card card in area.Cards.GroupBy(c => c.Bounds.Y).Select(g => g.OrderByDescending(c => c.Values.Count).First()))
+					area.Labels.AddRange(card.Values.Select(v => new KeyValuePair<UltraGridColumn, Rectangle>(v.Key, new Rectangle(left + 1, v.Value.Y, area.LabelWidth, lineHeight))));
 			int stackHeight = columnHeights.Max() + spacing;
 			bool bar = area.Overflows && scrollable;
 			int areaHeight = stackHeight + (bar ? lineHeight : 0);
 			area.LineCount = Math.Max(1, (areaHeight + lineHeight - 1) / lineHeight);
-			area.Bounds = new Rectangle(left, 0, width, area.LineCount * lineHeight);
-			area.Scrollbar = bar ? new Rectangle(left, area.Bounds.Bottom - lineHeight, width, lineHeight) : Rectangle.Empty;
+			area.Bounds = new Rectangle(left, 0, width + cardsLeft - left, area.LineCount * lineHeight);
+			area.Scrollbar = bar ? new Rectangle(cardsLeft, area.Bounds.Bottom - lineHeight, width, lineHeight) : Rectangle.Empty;
 			return area;
 		}
 
@@ -122,7 +131,7 @@ namespace Infragistics.Win.UltraWinGrid
 			return this.byColumns ? index / this.RowsPerColumn : index % this.TotalColumns;
 		}
 
-		private Card LayOutCard(UltraGridRow row, List<UltraGridColumn> lines, Rectangle bounds, bool caption, int lineHeight, bool compressStyle)
+		private Card LayOutCard(UltraGridRow row, List<UltraGridColumn> lines, Rectangle bounds, bool caption, int lineHeight, bool compressStyle, int labelWidth)
 		{
 			Card card = new Card { Row = row, Bounds = bounds };
 			int y = bounds.Y + 1;
@@ -133,10 +142,11 @@ namespace Infragistics.Win.UltraWinGrid
 					card.CompressButton = new Rectangle(card.Caption.Right - lineHeight + 4, y + 4, lineHeight - 8, lineHeight - 8);
 				y += lineHeight;
 			}
-			int labelWidth = Math.Min(this.LabelWidth, bounds.Width - 20);
+			labelWidth = Math.Min(labelWidth, bounds.Width - 20);
 			foreach (UltraGridColumn column in lines)
 			{
-				card.Labels.Add(new KeyValuePair<UltraGridColumn, Rectangle>(column, new Rectangle(bounds.X + 1, y, labelWidth, lineHeight)));
+				if (labelWidth > 0)
+					card.Labels.Add(new KeyValuePair<UltraGridColumn, Rectangle>(column, new Rectangle(bounds.X + 1, y, labelWidth, lineHeight)));
 				card.Values.Add(new KeyValuePair<UltraGridColumn, Rectangle>(column, new Rectangle(bounds.X + 1 + labelWidth, y, bounds.Width - 2 - labelWidth, lineHeight)));
 				y += lineHeight;
 			}

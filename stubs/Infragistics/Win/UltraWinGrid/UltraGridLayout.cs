@@ -21,6 +21,7 @@ namespace Infragistics.Win.UltraWinGrid
 			this.@override.Layout = this;
 			this.bands.Add(new UltraGridBand());
 			this.NoDataSourceMessageAppearance = new Appearance();
+			this.Appearance = new Appearance();
 		}
 
 		/// <summary>ResizeAllColumns fits the columns to the grid, ExtendLastColumn widens the last one to its edge (a change shows at once); leaving ResizeAllColumns keeps the widths it gave the columns.</summary>
@@ -96,7 +97,13 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.@override; }
 		}
 
-		public Appearance Appearance { get; set; } = new Appearance();
+		/// <summary>The layout's appearance; a change of it redraws the grid.</summary>
+		public Appearance Appearance
+		{
+			get { return this.appearance; }
+			set { this.appearance = value; value.Changed += (sender, e) => { if (this.Grid != null) this.Grid.Invalidate(); }; }
+		}
+		private Appearance appearance;
 		public AppearancesCollection Appearances { get; } = new AppearancesCollection();
 		public Appearance CaptionAppearance { get; set; } = new Appearance();
 		public UIElementBorderStyle BorderStyle { get; set; }

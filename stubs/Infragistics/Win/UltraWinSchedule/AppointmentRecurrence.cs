@@ -164,8 +164,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		private readonly System.Collections.Generic.Dictionary<System.DateTime, Appointment> occurrences = new System.Collections.Generic.Dictionary<System.DateTime, Appointment>();
 
 		/// <summary>The occurrences of the root appointment from start to end: one appointment a date, kept (so a selected or edited one
-		/// stays itself), at the root's time and for its duration (so they follow the root's times), with the root's subject; an
-		/// occurrence removed from the series is left out.</summary>
+		/// stays itself), at the root's time and for its duration (so they follow the root's times), with the root's subject, a changed one
+		/// where it now lies; an occurrence removed from the series is left out.</summary>
 		internal System.Collections.Generic.List<Appointment> GetOccurrences(Appointment root, System.DateTime start, System.DateTime end)
 		{
 			System.Collections.Generic.List<Appointment> list = new System.Collections.Generic.List<Appointment>();
@@ -190,6 +190,10 @@ namespace Infragistics.Win.UltraWinSchedule
 				if (occurrence.StartDateTime < end && occurrence.EndDateTime > start && !occurrence.IsRemoved)
 					list.Add(occurrence);
 			}
+			// A changed occurrence moved off its own date shows where it now lies.
+			foreach (Appointment variance in this.Variances)
+				if (!list.Contains(variance) && this.occurrences.ContainsValue(variance) && variance.StartDateTime < end && variance.EndDateTime > start && !variance.IsRemoved)
+					list.Add(variance);
 			return list;
 		}
 	}

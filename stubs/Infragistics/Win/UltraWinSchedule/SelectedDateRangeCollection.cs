@@ -13,7 +13,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 		}
 
-		/// <summary>Called after each change (Add, Remove, Clear) when set (the calendar's alternate ranges tell the calendar).</summary>
+		/// <summary>Called after each change (Add, Remove, Clear) when set (the calendar's ranges tell the calendar).</summary>
 		internal Action Changed;
 
 		private void OnChanged()

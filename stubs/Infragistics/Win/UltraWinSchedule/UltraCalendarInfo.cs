@@ -38,6 +38,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.activeDay = this.GetDay(System.DateTime.Today, true);
 			this.holidays.CollectionChanged += delegate { this.OnViewChanged(); };
 			this.notes.CollectionChanged += delegate { this.OnViewChanged(); };
+			this.SelectedDateRanges.Changed = this.OnViewChanged;
 		}
 
 		private readonly SelectedAppointmentsCollection selectedAppointments;

@@ -4,7 +4,10 @@ namespace Infragistics.Win.UltraWinSchedule
 	public abstract class UltraMonthViewSingleBase : ControlWithActivityBase
 	{
 		public int MaximumOwnersInView { get; set; }
-		public OwnerDisplayStyle OwnerDisplayStyle { get; set; }
+		private OwnerDisplayStyle ownerDisplayStyle;
+
+		/// <summary>Whether the owners share one area or each has its own; a change draws the view again in its new areas.</summary>
+		public OwnerDisplayStyle OwnerDisplayStyle { get { return this.ownerDisplayStyle; } set { this.ownerDisplayStyle = value; this.Invalidate(); } }
 		public OwnerNavigationStyle OwnerNavigationStyle { get; set; }
 		public DefaultableBoolean ShowOwnerHeader { get; set; }
 		public TimeDisplayStyleEnum TimeDisplayStyle { get; set; }
@@ -333,7 +336,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			return y >= 0 && column >= 0 && column < 7 && row < this.WeeksShown;
 		}
 
-		/// <summary>The activities of the date as they are listed in its cell: holidays, appointments, then notes;
+		/// <summary>The activities of the date as they are listed in its cell: holidays, appointments (on each day they cover), then notes;
 		/// in an owner's area, only that owner's appointments and notes.</summary>
 		private System.Collections.Generic.List<object> GetActivities(System.DateTime date)
 		{
@@ -344,7 +347,7 @@ namespace Infragistics.Win.UltraWinSchedule
 				if (holiday.StartDate.Date <= date && date <= holiday.EndDate.Date)
 					activities.Add(holiday);
 			foreach (Appointment appointment in info.GetShownAppointments(date, date.AddDays(1)))
-				if (appointment.StartDateTime.Date == date && (only == null || appointment.OwnerKey == only.Key))
+				if ((appointment.StartDateTime.Date == date || appointment.StartDateTime < date && appointment.EndDateTime > date) && (only == null || appointment.OwnerKey == only.Key))
 					activities.Add(appointment);
 			foreach (Note note in info.Notes)
 				if (note.Date.Date == date && (only == null || note.Owner == only))

@@ -10,7 +10,7 @@ namespace Infragistics.Win.UltraWinTree
 		private Appearance cellAppearance = null;
 		public string Format { get; set; }
 		public IValueList ValueList { get; set; }
-		/// <summary>Makes the column's cells as wide as the widest of its cells' texts (the preferred cell width; its height is kept).</summary>
+		/// <summary>Makes the column's cells as wide as the widest of its header caption (but in the free-form view) and its cells' texts (the preferred cell width; its height is kept).</summary>
 		public void PerformAutoResize()
 		{
 			UltraTree tree = this.Control;
