@@ -305,7 +305,8 @@ Partial Public Class frmCommonProps
 				chkDateButtonArea.CheckedChanged, _
 				chkAutoSelect.CheckedChanged, _
 				chkAutoCloseUp.CheckedChanged, _
-				chkSpinButtons.CheckedChanged
+				chkSpinButtons.CheckedChanged, _
+				chkAllowNull.CheckedChanged
 
 
 			'  Determine which checkbox fired the event.

@@ -133,13 +133,13 @@ Public Class Form1Tests
         Assert.Empty(LoggedEvents())
     End Sub
 
-    ''' <summary>With Mail open, a click on the Calendar header under Mail's three items (24-pixel headers, 22-pixel lines, 8 pixels of margin) opens Calendar only and clicks no item.</summary>
+    ''' <summary>With Mail open, a click on the Calendar header under Mail's three items (24-pixel headers, 22-pixel lines, 8 pixels of margin) opens Calendar only and clicks no item (the header click activates Calendar and is a GroupClick).</summary>
     <Fact>
     Public Sub ClickingTheCalendarHeader_OpensCalendarOnly()
         Application.DoEvents()
         GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Bar, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 40, 24 + 3 * 22 + 8 + 12, 0)})
         Assert.Same(Bar.Groups(1), Bar.SelectedGroup)
-        Assert.Equal(New String() {"SelectedGroupChanging|[1] - Calendar|False", "SelectedGroupChanged|[1] - Calendar|False"}, LoggedEvents())
+        Assert.Equal(New String() {"SelectedGroupChanging|[1] - Calendar|False", "SelectedGroupChanged|[1] - Calendar|False", "ActiveGroupChanging|[1] - Calendar|False", "ActiveGroupChanged|[1] - Calendar|False", "GroupClick|[1] - Calendar|False"}, LoggedEvents())
     End Sub
 
     <Fact>

@@ -42,6 +42,8 @@ namespace DataBindingCS.Tests
             DateTime start = dragged.StartDateTime, end = dragged.EndDateTime;
             calendar.SelectedDateRanges.Clear();
             calendar.SelectedDateRanges.Add(start.Date);
+            // Six of the owners' columns show at once: the appointment's owner's is scrolled into view.
+            this.DayView.EnsureColumnInView(start.Date, dragged.Owner, false);
             int hours = start.Hour < 12 ? 2 : -2;
             this.DayView.EnsureTimeSlotVisible(hours > 0 ? start : start.AddHours(hours), true);
             Rectangle box = (Rectangle)typeof(ControlWithActivityBase).GetMethod("AppointmentBounds", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.DayView, new object[] { dragged });

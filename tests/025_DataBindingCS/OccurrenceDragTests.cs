@@ -45,6 +45,8 @@ namespace DataBindingCS.Tests
             DateTime start = dragged.StartDateTime;
             calendar.SelectedDateRanges.Clear();
             calendar.SelectedDateRanges.Add(start.Date);
+            // Six of the owners' columns show at once: the occurrence's owner's is scrolled into view.
+            this.DayView.EnsureColumnInView(start.Date, dragged.Owner, false);
             // Two hours down, or up for an occurrence late in the day (the data's times follow the clock).
             int hours = start.Hour < 12 ? 2 : -2;
             this.DayView.EnsureTimeSlotVisible(hours > 0 ? start : start.AddHours(hours), true);
@@ -64,7 +66,8 @@ namespace DataBindingCS.Tests
         {
             this.form.Height -= 150;
             ScrollBar bar = this.DayView.Controls.OfType<VScrollBar>().Single(b => b.Visible);
-            Assert.Equal(this.DayView.ClientSize.Height, bar.Bottom);
+            // The slots' bar ends on the column scroll bar (PreferredInViewColumnCount 6 of the owners' columns show at once).
+            Assert.Equal(this.DayView.ClientSize.Height - this.DayView.Controls.OfType<HScrollBar>().Where(b => b.Visible).Sum(b => b.Height), bar.Bottom);
         }
     }
 }

@@ -113,6 +113,8 @@ Public Class TouchFormTests
     Public Sub AddButtons_TakeTheirOwnRoomBesideTheNumericEditorsTextAndSpinButtons()
         Using form As New TouchForm()
             form.Show()
+            ' The numeric editor shows its spin buttons once "Add spin buttons" is ticked.
+            Toggle(form, "ultraCheckEditor_AddSpinButton")
             Toggle(form, "ultraCheckEditor_AddButtonRightLeft")
             Dim numeric = Find(Of UltraNumericEditor)(form, "ultraNumericEditor")
             Dim text = numeric.Controls.OfType(Of TextBox)().Single()

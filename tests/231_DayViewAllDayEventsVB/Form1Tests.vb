@@ -49,9 +49,9 @@ Public Class Form1Tests
             form.UltraComboEditor_Scrolling.SelectedIndex = 2
             form.UltraNumericEditor_PreferredMaxHeight.Value = 100
             form.dayView.Refresh()
-            ' The slots start below the 20 pixel day headers and the 100 pixel area.
+            ' The slots start below the 40 pixel headings (the owners' group headings over the day headers) and the 100 pixel area.
             Dim firstSlotRow = Enumerable.Range(0, form.dayView.Height).First(Function(y) form.dayView.DateTimeFromPoint(New Point(form.dayView.Width \ 2, y)).HasValue)
-            Assert.Equal(120, firstSlotRow)
+            Assert.Equal(140, firstSlotRow)
             Dim bar = form.dayView.Controls.OfType(Of VScrollBar)().OrderBy(Function(b) b.Top).First() ' the all-day area's bar, above the slots' one
             Assert.True(bar.Visible)
             Assert.Equal(14, bar.Maximum)

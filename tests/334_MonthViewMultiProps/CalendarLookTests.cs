@@ -91,13 +91,12 @@ public class CalendarLookTests
 			Field<ComboBox>(form, "cboDateButtonType").SelectedItem = DateButtonType.Custom;
 			Field<Button>(form, "btnAddDateButton").PerformClick();
 			UltraCalendarCombo combo = Field<UltraCalendarCombo>(form, "ultraCalendarCombo1");
-			MonthCalendar calendar = (MonthCalendar)typeof(DateTimePicker).GetField("month_calendar", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(combo);
-			int y = calendar.ClientSize.Height - 1;
-			while (y > 0 && calendar.HitTest(calendar.ClientSize.Width / 2, y).HitArea != MonthCalendar.HitArea.TodayLink)
-				y--;
-
-			// The designer's Today button and the added one share the bottom line; the added one is on the right.
-			typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(calendar, new object[] { new MouseEventArgs(MouseButtons.Left, 1, calendar.ClientSize.Width - 5, y, 0) });
+			// The arrow drops the combo's calendar down: its date buttons share the line under the months; the added one is on the right.
+			typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(combo, new object[] { new MouseEventArgs(MouseButtons.Left, 1, combo.ClientSize.Width - 5, combo.ClientSize.Height / 2, 0) });
+			UltraMonthViewMulti dropDownView = (UltraMonthViewMulti)typeof(UltraCalendarCombo).GetField("dropDownView", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(combo);
+			Button added = dropDownView.Parent.Controls.OfType<Button>().OrderBy(b => b.Left).Last();
+			Assert.Equal("Birthday", added.Text);
+			added.PerformClick();
 
 			Assert.Equal(2, combo.DateButtons.Count);
 			Assert.Equal(Field<UltraCalendarCombo>(form, "ultraCalendarComboDateButtonDate").Value, combo.Value);

@@ -136,7 +136,8 @@ namespace InfragisticsWinUltraWinScheduleS342.Tests
                 main.Show();
                 Application.DoEvents();
                 UltraDayView dayView = Field<UltraDayView>(main, "dayView");
-                Cursor.Position = dayView.PointToScreen(new Point(60, 30));
+                // The first slot of the first owner, below the date's heading and the owners' headings.
+                Cursor.Position = dayView.PointToScreen(new Point(60, 50));
                 frmOwnerTimeSlotSettings shown = null;
                 EventHandler idle = null;
                 idle = (s, e) =>

@@ -74,7 +74,8 @@ Public Class FrmMainTests
             main.Show()
             Application.DoEvents()
             Dim dayView = Field(Of UltraDayView)(main, "dayView")
-            Cursor.Position = dayView.PointToScreen(New Point(60, 30))
+            ' The first slot of the first owner, below the date's heading and the owners' headings.
+            Cursor.Position = dayView.PointToScreen(New Point(60, 50))
             Dim shown As frmOwnerTimeSlotSettings = Nothing
             Dim idle As EventHandler = Nothing
             idle = Sub(s, e)

@@ -1,4 +1,5 @@
 using System;
+using System.Drawing;
 using System.Reflection;
 using System.Windows.Forms;
 using Infragistics.Win.UltraWinSchedule;
@@ -21,10 +22,18 @@ namespace Validator_CS.Tests
                 typeof(Control).GetMethod("OnKeyDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(date, new object[] { new KeyEventArgs(Keys.Back) });
                 Assert.Null(date.Value);
 
-                // The user picks 15 April, the date the picker held before it was emptied.
-                MonthCalendar calendar = (MonthCalendar)typeof(DateTimePicker).GetField("month_calendar", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(date);
+                // The user drops the calendar down and picks 15 April, the date the picker held before it was emptied.
                 DateTime picked = new DateTime(2008, 4, 15);
-                typeof(MonthCalendar).GetMethod("OnDateSelected", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(calendar, new object[] { new DateRangeEventArgs(picked, picked) });
+                typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(date, new object[] { new MouseEventArgs(MouseButtons.Left, 1, date.ClientSize.Width - 5, date.ClientSize.Height / 2, 0) });
+                UltraMonthViewMulti view = (UltraMonthViewMulti)typeof(UltraCalendarCombo).GetField("dropDownView", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(date);
+                Rectangle cell = Rectangle.Empty;
+                view.UIElement.VerifyChildElements();
+                foreach (Infragistics.Win.UIElement month in view.UIElement.ChildElements)
+                    foreach (Infragistics.Win.UIElement week in month.ChildElements)
+                        foreach (Infragistics.Win.UIElement child in week.ChildElements)
+                            if (child is Infragistics.Win.UltraWinSchedule.MonthViewMulti.DayUIElement && ((Infragistics.Win.UltraWinSchedule.MonthViewMulti.DayUIElement)child).Date == picked && !((Infragistics.Win.UltraWinSchedule.MonthViewMulti.DayUIElement)child).IsTrailingDay)
+                                cell = child.Rect;
+                typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(view, new object[] { new MouseEventArgs(MouseButtons.Left, 1, cell.X + cell.Width / 2, cell.Y + cell.Height / 2, 0) });
                 Assert.Equal(picked, date.Value);
             }
             finally

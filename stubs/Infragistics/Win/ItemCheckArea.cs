@@ -3,8 +3,11 @@ namespace Infragistics.Win
 {
 	public enum ItemCheckArea
 	{
-		Item,
+		/// <summary>Resolves to CheckBox.</summary>
 		Default,
+		/// <summary>Only a click on the item's check box checks it.</summary>
 		CheckBox,
+		/// <summary>A click anywhere on the item checks it.</summary>
+		Item,
 	}
 }

@@ -129,7 +129,7 @@ namespace Infragistics.Win
 				this.owner = null;
 		}
 
-		/// <summary>Opens a plain list of the items below the screen rect: a picked item becomes the selected one and the owner is told (selected item changed, committed); closing tells the owner (OnCloseUp).</summary>
+		/// <summary>Opens a plain list of the items below the screen rect: a picked item becomes the selected one and the owner is told (selected item changed, committed); closing tells the owner (OnCloseUp) and gives the keyboard back to the owner's control.</summary>
 		bool IValueList.DropDown(System.Drawing.Rectangle rect, int selectedItemIndex, string text)
 		{
 			if (this.dropDown != null)
@@ -147,11 +147,19 @@ namespace Infragistics.Win
 				if (this.owner != null)
 					this.owner.OnSelectionChangeCommitted();
 			});
+			// The owner's control (its edit control where it has one) gets the keyboard back as the list closes: Mono gives it to no window once the drop-down's window has gone.
+			System.Windows.Forms.Control ownerControl = this.owner == null ? null : this.owner.EditControl ?? this.owner.Control;
 			drop.Closed += (s, e) =>
 			{
 				this.dropDown = null;
 				if (this.owner != null)
 					this.owner.OnCloseUp();
+				System.Windows.Forms.Form form = ownerControl == null || ownerControl.IsDisposed ? null : ownerControl.FindForm();
+				if (form == null)
+					return;
+				form.Activate();
+				if (ownerControl.CanFocus)
+					ownerControl.Focus();
 			};
 			this.dropDown = drop;
 			drop.Show(new System.Drawing.Point(rect.Left, rect.Bottom));

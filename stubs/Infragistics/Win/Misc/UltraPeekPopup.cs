@@ -30,8 +30,14 @@ namespace Infragistics.Win.Misc
 		public Control Content { get; set; }
 		public PeekLocation PeekLocation { get; set; }
 
-		/// <summary>Milliseconds before the popup hides itself (the stand-in keeps it).</summary>
+		/// <summary>Milliseconds the popup stays open once the pointer is over neither it nor the rectangle it was shown beside (0: until closed).</summary>
 		public int AutoHideDelay { get; set; } = 5000;
+
+		/// <summary>Watches the pointer while the popup shows, for AutoHideDelay.</summary>
+		private Timer autoHideTimer;
+
+		/// <summary>When (Environment.TickCount) the pointer was last over the popup or its rectangle, or the popup was shown.</summary>
+		private int pointerLastOver;
 
 		/// <summary>The space around the caption and the content; null for the default.</summary>
 		public Padding? CaptionMargin { get; set; }
@@ -77,6 +83,8 @@ namespace Infragistics.Win.Misc
 			this.window.Padding = contentMargin;
 			this.captionLabel.Text = this.Caption;
 			this.captionLabel.Padding = captionMargin;
+			// The caption's line with the margin above and below it.
+			this.captionLabel.Height = Math.Max(24, this.captionLabel.Font.Height + captionMargin.Vertical + 4);
 			if (this.CaptionAppearance != null)
 			{
 				if (!this.CaptionAppearance.BackColor.IsEmpty) this.captionLabel.BackColor = this.CaptionAppearance.BackColor;
@@ -101,6 +109,28 @@ namespace Infragistics.Win.Misc
 			this.window.Location = at;
 			this.window.ResumeLayout();
 			this.window.Show();
+			this.pointerLastOver = Environment.TickCount;
+			if (this.autoHideTimer == null)
+			{
+				this.autoHideTimer = new Timer { Interval = 100 };
+				this.autoHideTimer.Tick += (sender, e) => this.AutoHide();
+			}
+			this.autoHideTimer.Start();
+		}
+
+		/// <summary>Closes the popup once the pointer has been away from it and its rectangle for AutoHideDelay.</summary>
+		private void AutoHide()
+		{
+			if (!this.IsDisplayed)
+			{
+				this.autoHideTimer.Stop();
+				return;
+			}
+			Point pointer = Cursor.Position;
+			if (this.window.Bounds.Contains(pointer) || this.ExclusionRect.Contains(pointer))
+				this.pointerLastOver = Environment.TickCount;
+			else if (this.AutoHideDelay > 0 && Environment.TickCount - this.pointerLastOver >= this.AutoHideDelay)
+				this.Close();
 		}
 
 		/// <summary>Hides the popup.</summary>
@@ -120,6 +150,8 @@ namespace Infragistics.Win.Misc
 
 		protected override void Dispose(bool disposing)
 		{
+			if (disposing && this.autoHideTimer != null)
+				this.autoHideTimer.Dispose();
 			if (disposing && this.window != null)
 			{
 				this.window.Controls.Clear();

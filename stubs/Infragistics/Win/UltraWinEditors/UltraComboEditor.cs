@@ -235,7 +235,7 @@ namespace Infragistics.Win.UltraWinEditors
 				ValueListItem item = this.items[i];
 				item.CheckState = item.CheckState == CheckState.Unchecked ? CheckState.Checked
 					: item.CheckState == CheckState.Checked && this.CheckedListSettings.CheckBoxStyle == CheckStyle.TriStateCheck ? CheckState.Indeterminate : CheckState.Unchecked;
-			}, this.CheckedListSettings.CheckBoxAlignment);
+			}, this.CheckedListSettings.CheckBoxAlignment, this.CheckedListSettings.ItemCheckArea);
 			menu.Closed += (sender, args) =>
 			{
 				if (args.CloseReason == ToolStripDropDownCloseReason.ItemClicked)

@@ -40,6 +40,7 @@ namespace Infragistics.Win.UltraWinEditors
 			// The limits are MinValue and MaxValue; a value outside them is kept as set.
 			this.Minimum = decimal.MinValue;
 			this.Maximum = decimal.MaxValue;
+			this.SpinButtonDisplayStyle = ButtonDisplayStyle.Never;
 		}
 
 		/// <summary>The lowest value the spin buttons reach; setting it leaves Value as it is. A Double editor gives it as a double.</summary>
@@ -202,7 +203,21 @@ namespace Infragistics.Win.UltraWinEditors
 		}
 		public Infragistics.Win.UltraWinMaskedEdit.MaskMode MaskDisplayMode { get; set; }
 		public char PromptChar { get; set; }
-		public ButtonDisplayStyle SpinButtonDisplayStyle { get; set; }
+		private ButtonDisplayStyle spinButtonDisplayStyle = ButtonDisplayStyle.Never;
+
+		/// <summary>Whether the up-down's arrows show (Always and OnMouseEnter show them, Never not): hidden, the text takes their room.</summary>
+		public ButtonDisplayStyle SpinButtonDisplayStyle
+		{
+			get { return this.spinButtonDisplayStyle; }
+			set
+			{
+				this.spinButtonDisplayStyle = value;
+				// Mono's up-down docks its arrows (a control of its own kind) at a side and its text box to fill the rest.
+				foreach (Control child in this.Controls)
+					if (!(child is TextBoxBase) && child.GetType().DeclaringType == typeof(UpDownBase))
+						child.Visible = value != ButtonDisplayStyle.Never;
+			}
+		}
 		/// <summary>The edge the up-down arrows show on.</summary>
 		public ButtonAlignment SpinButtonAlignment
 		{

@@ -1,4 +1,5 @@
-// Stand-in for the vendor control library (not its code): the explorer bar's ExplorerBar style (every group one below another, a header click expanding or collapsing its group, the bar scrolling while the groups are taller than it).
+// Stand-in for the vendor control library (not its code): the explorer bar's ExplorerBar style (the groups one below another, in as many columns as ColumnCount says, a header click expanding or collapsing its group, the bar scrolling while the groups are taller than it).
+using System;
 using System.Drawing;
 
 namespace Infragistics.Win.UltraWinExplorerBar
@@ -11,27 +12,61 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			get { return this.style == UltraExplorerBarStyle.ExplorerBar; }
 		}
 
-		/// <summary>The group's header in the ExplorerBar style: below the groups before it, each its header, its items or container and GroupSpacing, less what the bar is scrolled by.</summary>
+		/// <summary>The group's header in the ExplorerBar style: at the top of its place (StackedGroupBounds), less what the bar is scrolled by.</summary>
 		private Rectangle GetStackedHeaderBounds(int index)
 		{
 			int scrolled = this.itemScrollBar.Visible ? this.itemScrollBar.Value : 0;
-			int width = this.ClientSize.Width - (this.itemScrollBar.Visible ? this.itemScrollBar.Width : 0);
-			return new Rectangle(0, this.StackedTop(index) - scrolled, width, this.HeadersHeight(index, index + 1));
+			Rectangle place = this.StackedGroupBounds(index);
+			return new Rectangle(place.X, place.Y - scrolled, place.Width, this.HeadersHeight(index, index + 1));
 		}
 
-		/// <summary>Where the groups from index on start in the ExplorerBar style, unscrolled.</summary>
-		private int StackedTop(int index)
+		/// <summary>
+		/// The place of the group (its header and its items or container) in the ExplorerBar style, unscrolled: the groups
+		/// fill rows of ColumnCount columns (ColumnSpacing apart) inside the bar's Margins, each taking as many columns as its
+		/// ColumnsSpanned says (at most ColumnCount); a group that doesn't fit in what is left of a row starts the next one,
+		/// GroupSpacing below the row's highest group. In one column the groups stand one below another.
+		/// </summary>
+		private Rectangle StackedGroupBounds(int index)
 		{
-			int top = 0;
-			for (int i = 0; i < index; i++)
-				top += this.HeadersHeight(i, i + 1) + this.StackedContentHeight(this.groups[i]) + this.GroupSpacing;
-			return top;
+			if (index < 0 || index >= this.groups.Count)
+				return Rectangle.Empty;
+			Rectangle area = this.GroupsArea;
+			int width = area.Width - (this.itemScrollBar.Visible ? this.itemScrollBar.Width : 0);
+			int columns = Math.Max(1, this.ColumnCount);
+			int columnWidth = Math.Max(0, (width - (columns - 1) * this.ColumnSpacing) / columns);
+			int column = 0, rowTop = area.Y, rowHeight = 0;
+			for (int i = 0; ; i++)
+			{
+				UltraExplorerBarGroup group = this.groups[i];
+				int span = Math.Min(columns, Math.Max(1, group.ColumnsSpanned));
+				if (column > 0 && column + span > columns)
+				{
+					rowTop += rowHeight + this.GroupSpacing;
+					column = 0;
+					rowHeight = 0;
+				}
+				int height = this.HeadersHeight(i, i + 1) + this.StackedContentHeight(group);
+				if (i == index)
+				{
+					int x = area.X + column * (columnWidth + this.ColumnSpacing);
+					int right = column + span == columns ? area.X + width : x + span * columnWidth + (span - 1) * this.ColumnSpacing;
+					return new Rectangle(x, rowTop, Math.Max(0, right - x), height);
+				}
+				rowHeight = Math.Max(rowHeight, height);
+				column += span;
+			}
 		}
 
-		/// <summary>The height of all the groups in the ExplorerBar style.</summary>
+		/// <summary>The height all the groups need in the ExplorerBar style, from the bar's top to the bottom margin below the lowest.</summary>
 		private int StackedHeight
 		{
-			get { return this.groups.Count == 0 ? 0 : this.StackedTop(this.groups.Count) - this.GroupSpacing; }
+			get
+			{
+				int bottom = 0;
+				for (int i = 0; i < this.groups.Count; i++)
+					bottom = Math.Max(bottom, this.StackedGroupBounds(i).Bottom);
+				return this.groups.Count == 0 ? 0 : bottom + Math.Max(0, this.Margins.Bottom);
+			}
 		}
 
 		/// <summary>The height below a group's header in the ExplorerBar style: none while collapsed; its container's ContainerHeight (its own, else the bar's group settings', else two thirds of the bar's height, as in the Toolbox styles); else its items' lines.</summary>
@@ -40,7 +75,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			if (!group.Expanded)
 				return 0;
 			if (!group.HasContainer)
-				return group.Items.Count * ItemHeight + 8;
+				return this.ItemsHeight(group);
 			int height = group.Settings.ContainerHeight > 0 ? group.Settings.ContainerHeight : this.GroupSettings.ContainerHeight;
 			return height > 0 ? height : this.ClientSize.Height * 2 / 3;
 		}

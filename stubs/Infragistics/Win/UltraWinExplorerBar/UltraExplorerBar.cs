@@ -8,10 +8,10 @@ namespace Infragistics.Win.UltraWinExplorerBar
 {
 	public partial class UltraExplorerBar : Control, ISupportInitialize
 	{
-		/// <summary>The height of a group's header (half as high again under touch metrics).</summary>
+		/// <summary>The height of a group's header, higher for large header images (half as high again under touch metrics).</summary>
 		private int HeaderHeight
 		{
-			get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 24); }
+			get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, this.UseLargeGroupHeaderImages == DefaultableBoolean.True ? 40 : 24); }
 		}
 		private readonly UltraExplorerBarGroupsCollection groups;
 		private UltraExplorerBarGroup selectedGroup;
@@ -22,6 +22,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			this.SetStyle(ControlStyles.ResizeRedraw, true);
 			this.itemScrollBar.ValueChanged += (sender, e) => { this.PerformLayout(); this.Invalidate(); };
 			this.Controls.Add(this.itemScrollBar);
+			this.FollowLayoutSettings();
 		}
 
 		/// <summary>Scrolls the selected group's items where they don't all fit its area.</summary>
@@ -32,7 +33,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		{
 			UltraExplorerBarGroup selected = this.SelectedGroup;
 			Rectangle area = this.IsExplorerBarStyle ? this.ClientRectangle : this.ContentBounds;
-			int needed = this.IsExplorerBarStyle ? this.StackedHeight : selected != null && !selected.HasContainer ? selected.Items.Count * ItemHeight + 8 : 0;
+			int needed = this.IsExplorerBarStyle ? this.StackedHeight : selected != null && !selected.HasContainer ? this.ItemsHeight(selected) : 0;
 			bool scroll = area.Height > 0 && needed > area.Height;
 			if (scroll)
 			{
@@ -165,10 +166,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 				this.ItemRemoved(this, new ItemEventArgs(item));
 		}
 
-		/// <summary>The space around the groups.</summary>
-		public Margins Margins { get; } = new Margins();
 		public UltraExplorerBarItemSettings ItemSettings { get; } = new UltraExplorerBarItemSettings();
-		public DefaultableBoolean UseLargeGroupHeaderImages { get; set; }
 		public DefaultableBoolean UseOsThemes { get; set; }
 
 		/// <summary>The setting, with Default counting as True.</summary>
@@ -177,9 +175,6 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			get { return this.UseOsThemes != DefaultableBoolean.False; }
 		}
 
-		public int ColumnSpacing { get; set; }
-		public int ColumnCount { get; set; } = 1;
-		public bool NavigationOverflowButtonAreaVisible { get; set; } = true;
 		/// <summary>How many group headers the navigation pane shows at most (kept; the stand-in shows all).</summary>
 		public int NavigationMaxGroupHeaders { get; set; } = -1;
 		/// <summary>When the navigation pane expands or collapses; the stand-in only keeps it.</summary>
@@ -246,17 +241,16 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		public UltraExplorerBarGroupSettings GroupSettings { get; } = new UltraExplorerBarGroupSettings();
 		public Color ImageTransparentColor { get; set; }
 		public StateButtonCheckStyle StateButtonCheckStyle { get; set; }
-		public int GroupSpacing { get; set; }
 		public DefaultableBoolean AcceptsFocus { get; set; }
 		public bool ShowDefaultContextMenu { get; set; } = true;
 
 		private UltraExplorerBarItem activeItem;
 
-		/// <summary>The item last activated (set by code or a click); while the bar has focus it shows a focus rectangle.</summary>
+		/// <summary>The item last activated (set by code or a click; see SetActiveItem); while the bar has focus it shows a focus rectangle.</summary>
 		public UltraExplorerBarItem ActiveItem
 		{
 			get { return this.activeItem; }
-			set { this.activeItem = value; this.Invalidate(); }
+			set { this.SetActiveItem(value); }
 		}
 
 		private UltraExplorerBarItem checkedItem;
@@ -268,9 +262,12 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			set
 			{
 				UltraExplorerBarItem previous = this.checkedItem;
-				this.checkedItem = value;
 				if (previous != null && previous != value)
 					previous.Checked = false;
+				// ItemCheckStateChanging cancelled the uncheck: the previous item stays the checked one.
+				if (previous != null && previous != value && previous.Checked)
+					return;
+				this.checkedItem = value;
 				if (value != null)
 					value.Checked = true;
 				this.Invalidate();
@@ -349,8 +346,12 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		{
 		}
 
+		/// <summary>Places the containers of the groups added while the bar's layout was suspended (the designer resumes it without a layout).</summary>
 		public void EndInit()
 		{
+			this.UpdateItemScroll();
+			this.PositionContainers();
+			this.Invalidate();
 		}
 
 		internal void OnGroupsChanged()
@@ -370,12 +371,13 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			if (this.IsExplorerBarStyle)
 				return this.GetStackedHeaderBounds(index);
 			int selected = this.groups.IndexOf(this.SelectedGroup);
-			int top = this.ClientSize.Height - this.HeadersHeight(index, this.groups.Count);
+			Rectangle area = this.GroupsArea;
+			int top = area.Bottom - this.HeadersHeight(index, this.groups.Count);
 			if (this.IsStacked && index <= selected)
-				top = this.HeadersHeight(0, index);
+				top = area.Y + this.HeadersHeight(0, index);
 			else if (this.IsStacked && this.style != UltraExplorerBarStyle.Listbar)
 				top = this.ContentBounds.Bottom + this.HeadersHeight(selected + 1, index);
-			return new Rectangle(0, top, this.ClientSize.Width, this.HeadersHeight(index, index + 1));
+			return new Rectangle(area.X, top, area.Width, this.HeadersHeight(index, index + 1));
 		}
 
 		/// <summary>The height of the headers of the groups from start up to end (a group whose HeaderVisible is False, in its own or the bar's settings, has none).</summary>
@@ -403,13 +405,14 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			get
 			{
 				int count = this.groups.Count, selected = this.groups.IndexOf(this.SelectedGroup);
-				int fill = Math.Max(0, this.ClientSize.Height - this.HeadersHeight(0, count));
+				Rectangle area = this.GroupsArea;
+				int fill = Math.Max(0, area.Height - this.HeadersHeight(0, count));
 				if (!this.IsStacked || selected < 0)
-					return new Rectangle(0, 0, this.ClientSize.Width, fill);
+					return new Rectangle(area.X, area.Y, area.Width, fill);
 				UltraExplorerBarGroup group = this.groups[selected];
 				int height = this.style == UltraExplorerBarStyle.Listbar ? fill
-					: group.HasContainer ? Math.Min(fill, group.Settings.ContainerHeight > 0 ? group.Settings.ContainerHeight : fill * 2 / 3) : Math.Min(fill, group.Items.Count * ItemHeight + 8);
-				return new Rectangle(0, this.HeadersHeight(0, selected + 1), this.ClientSize.Width, height);
+					: group.HasContainer ? Math.Min(fill, group.Settings.ContainerHeight > 0 ? group.Settings.ContainerHeight : fill * 2 / 3) : Math.Min(fill, this.ItemsHeight(group));
+				return new Rectangle(area.X, area.Y + this.HeadersHeight(0, selected + 1), area.Width, height);
 			}
 		}
 
@@ -417,20 +420,10 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		{
 			base.OnLayout(levent);
 			this.UpdateItemScroll();
-			foreach (Control control in this.Controls)
-			{
-				UltraExplorerBarContainerControl container = control as UltraExplorerBarContainerControl;
-				if (container == null)
-					continue;
-				Rectangle area = Rectangle.Empty;
-				foreach (UltraExplorerBarGroup group in this.groups)
-					if (group.HasContainer && group.Container == container)
-						area = this.GetContentBounds(group);
-				bool shown = area.Height > 0;
-				container.Visible = shown;
-				if (shown)
-					container.Bounds = area;
-			}
+			this.PositionContainers();
+			// The elements follow the style and the settings (the navigation pane's quick customize button).
+			if (this.uiElement != null)
+				this.uiElement.DirtyChildElements(false);
 		}
 
 		protected override void OnPaint(PaintEventArgs e)
@@ -441,10 +434,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 				Rectangle header = this.GetHeaderBounds(i);
 				if (header.Height == 0)
 					continue;
-				UltraExplorerBarGroup group = this.groups[i];
-				e.Graphics.FillRectangle(group == this.SelectedGroup && !this.IsExplorerBarStyle ? SystemBrushes.ControlDark : SystemBrushes.Control, header);
-				e.Graphics.DrawRectangle(SystemPens.ControlDarkDark, header.X, header.Y, header.Width - 1, header.Height - 1);
-				TextRenderer.DrawText(e.Graphics, group.Text, this.Font, header, this.ForeColor, TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
+				this.DrawGroupHeader(e.Graphics, this.groups[i], header);
 			}
 			this.UpdateItemScroll();
 			foreach (UltraExplorerBarGroup selected in this.groups)
@@ -466,7 +456,8 @@ namespace Infragistics.Win.UltraWinExplorerBar
 				}
 				e.Graphics.ResetClip();
 			}
-			// The navigation pane's quick customize button, while its element is there (a creation filter may remove it).
+			// The navigation pane's overflow area and its quick customize button, while its element is there (a creation filter may remove it).
+			this.DrawNavigationOverflowArea(e.Graphics);
 			UltraExplorerBarUIElement main = this.UIElement;
 			main.VerifyChildElements(true);
 			UIElement button = main.GetDescendant(typeof(NavigationOverflowQuickCustomizeButtonUIElement));
@@ -485,14 +476,21 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			}
 			AppearanceData look = new AppearanceData();
 			AppearancePropFlags wanted = AppearancePropFlags.ForeColor | AppearancePropFlags.FontData | AppearancePropFlags.Image;
+			GroupStyle groupStyle = this.GroupStyleResolved(item.Group);
+			if (IsLargeImageStyle(groupStyle))
+				this.MergeLargeItemAppearances(item, ref look, ref wanted);
 			item.ResolveAppearance(ref look, ref wanted, item == this.activeItem, item.Checked, false, false);
 			Rectangle text = Rectangle.FromLTRB(Math.Min(bounds.Right, bounds.X + Math.Max(0, item.Settings.Indent)), bounds.Y, bounds.Right, bounds.Bottom);
 			Image image = look.Image as Image;
+			int imageSize = IsLargeImageStyle(groupStyle) ? 32 : 16;
 			if (image != null)
 			{
-				graphics.DrawImage(image, text.X, text.Y + (text.Height - 16) / 2, 16, 16);
-				text = Rectangle.FromLTRB(Math.Min(text.Right, text.X + 20), text.Y, text.Right, text.Bottom);
+				graphics.DrawImage(image, text.X, text.Y + (text.Height - imageSize) / 2, imageSize, imageSize);
+				text = Rectangle.FromLTRB(Math.Min(text.Right, text.X + imageSize + 4), text.Y, text.Right, text.Bottom);
 			}
+			// LargeImagesOnly shows the items' images without their text.
+			if (groupStyle == GroupStyle.LargeImagesOnly)
+				return;
 			using (Font font = look.CreateFont(this.Font))
 				TextRenderer.DrawText(graphics, item.Text ?? item.Key, font ?? this.Font, text, look.ForeColor.IsEmpty ? this.ForeColor : look.ForeColor, TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
 		}
@@ -515,19 +513,23 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 22); }
 		}
 
-		/// <summary>The line of a shown group's item (a group without a container lists its items from the top of its content, less what they are scrolled by).</summary>
+		/// <summary>The line of a shown group's item (a group without a container lists its items from the top of its item area, inside its inner margins, less what they are scrolled by).</summary>
 		private Rectangle GetItemBounds(UltraExplorerBarGroup group, int index)
 		{
 			int scrolled = this.itemScrollBar.Visible && !this.IsExplorerBarStyle ? this.itemScrollBar.Value : 0;
-			int width = this.ClientSize.Width - 8 - (this.itemScrollBar.Visible ? this.itemScrollBar.Width : 0);
-			return new Rectangle(8, this.GetContentBounds(group).Y + index * ItemHeight + 4 - scrolled, Math.Max(0, width), ItemHeight);
+			Rectangle area = this.ItemArea(group);
+			Padding inner = this.InnerMargins(group);
+			int width = area.Width - inner.Horizontal - (this.itemScrollBar.Visible && !this.IsExplorerBarStyle ? this.itemScrollBar.Width : 0);
+			int line = this.ItemLineHeight(group);
+			return new Rectangle(area.X + inner.Left, area.Y + inner.Top + index * line - scrolled, Math.Max(0, width), line);
 		}
 
 		protected override void OnMouseDown(MouseEventArgs e)
 		{
 			base.OnMouseDown(e);
-			// A bar that accepts focus takes it on a click.
-			if (this.AcceptsFocus == DefaultableBoolean.True && this.CanFocus)
+			this.ExitEditMode(true);
+			// A bar that accepts focus (Default counting as True) takes it on a click.
+			if (this.AcceptsFocus != DefaultableBoolean.False && this.CanFocus)
 				this.Focus();
 			for (int i = 0; i < this.groups.Count; i++)
 			{
@@ -537,6 +539,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 						this.ToggleExpanded(this.groups[i]);
 					else
 						this.SelectedGroup = this.groups[i];
+					this.OnHeaderPressed(this.groups[i], e);
 					return;
 				}
 			}
@@ -550,9 +553,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			{
 				if (!this.GetItemBounds(selected, i).Contains(e.Location))
 					continue;
-				this.ActiveItem = selected.Items[i];
-				if (this.ItemClick != null)
-					this.ItemClick(this, new ItemEventArgs(selected.Items[i]));
+				this.OnItemPressed(selected.Items[i], e);
 				// In the toolbox style the clicked item becomes the bar's checked item.
 				if (this.Style == UltraExplorerBarStyle.VisualStudio2005Toolbox)
 					this.CheckedItem = selected.Items[i];

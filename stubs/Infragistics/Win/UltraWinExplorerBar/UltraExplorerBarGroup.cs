@@ -57,8 +57,19 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			get { return this.Bar == null ? -1 : this.Bar.Groups.IndexOf(this); }
 		}
 
-		/// <summary>The number of columns the group takes when the bar has several.</summary>
-		public int ColumnsSpanned { get; set; } = 1;
+		private int columnsSpanned = 1;
+
+		/// <summary>The number of columns the group takes when the bar has several; a change lays its bar out again.</summary>
+		public int ColumnsSpanned
+		{
+			get { return this.columnsSpanned; }
+			set
+			{
+				this.columnsSpanned = value;
+				if (this.Bar != null)
+					this.Bar.OnGroupsChanged();
+			}
+		}
 
 		public string Key { get; set; }
 		public string Text { get; set; }

@@ -91,6 +91,14 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			this.owner.OnGroupRemoved(group);
 		}
 
+		/// <summary>Moves the group to the place (a dragged group dropped there).</summary>
+		internal void Move(UltraExplorerBarGroup group, int index)
+		{
+			this.groups.Remove(group);
+			this.groups.Insert(System.Math.Min(index, this.groups.Count), group);
+			this.owner.OnGroupsChanged();
+		}
+
 		public void Clear()
 		{
 			this.groups.Clear();

@@ -22,13 +22,15 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		}
 		private bool isChecked;
 
-		/// <summary>Whether the item is checked; a change raises the bar's ItemCheckStateChanged.</summary>
+		/// <summary>Whether the item is checked; a change raises the bar's ItemCheckStateChanging first (cancelable) and ItemCheckStateChanged after.</summary>
 		public bool Checked
 		{
 			get { return this.isChecked; }
 			set
 			{
 				if (this.isChecked == value)
+					return;
+				if (this.Group != null && this.Group.Bar != null && !this.Group.Bar.OnItemCheckStateChanging(this))
 					return;
 				this.isChecked = value;
 				if (this.Group != null && this.Group.Bar != null)

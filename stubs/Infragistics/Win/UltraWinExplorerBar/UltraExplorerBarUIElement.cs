@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): the element covering an explorer bar; in the navigation pane style it holds the overflow area's quick customize button.
+// Stand-in for the vendor control library (not its code): the element covering an explorer bar; in the navigation pane style it holds the quick customize button at the right of the overflow area, the strip below the headers.
 namespace Infragistics.Win.UltraWinExplorerBar
 {
 	public class UltraExplorerBarUIElement : ControlUIElementBase
@@ -10,7 +10,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		{
 		}
 
-		/// <summary>The quick customize button at the bottom right of a navigation pane; the bar's creation filter is asked before and after each element makes its children.</summary>
+		/// <summary>The quick customize button at the right end of a navigation pane's overflow area (none while the area is hidden); the bar's creation filter is asked before and after each element makes its children.</summary>
 		protected override void PositionChildElements()
 		{
 			UltraExplorerBar bar = (UltraExplorerBar)this.Control;
@@ -18,10 +18,12 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			if (filter != null && filter.BeforeCreateChildElements(this))
 				return;
 			this.ChildElements.Clear();
-			if (bar.Style == UltraExplorerBarStyle.OutlookNavigationPane)
+			System.Drawing.Rectangle area = bar.NavigationOverflowArea;
+			if (area.Height > 0)
 			{
 				NavigationOverflowQuickCustomizeButtonUIElement button = new NavigationOverflowQuickCustomizeButtonUIElement(this);
-				button.Rect = new System.Drawing.Rectangle(this.Rect.Right - ButtonSize, this.Rect.Bottom - ButtonSize, ButtonSize, ButtonSize);
+				int size = System.Math.Min(ButtonSize, area.Height - 4);
+				button.Rect = new System.Drawing.Rectangle(area.Right - size - 2, area.Y + (area.Height - size) / 2, size, size);
 				this.ChildElements.Add(button);
 				if (filter != null && !filter.BeforeCreateChildElements(button))
 					filter.AfterCreateChildElements(button);

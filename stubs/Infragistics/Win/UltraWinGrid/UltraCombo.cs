@@ -643,7 +643,8 @@ namespace Infragistics.Win.UltraWinGrid
 			foreach (UltraGridRow row in this.Rows)
 				texts.Add(this.RowText(row));
 			Infragistics.Win.CheckedListDropDown.AddCheckItems(menu, this, new System.Drawing.Point(0, this.Height), texts, this.GetCheckState,
-				i => this.SetCheckState(i, this.GetCheckState(i) == System.Windows.Forms.CheckState.Checked ? System.Windows.Forms.CheckState.Unchecked : System.Windows.Forms.CheckState.Checked));
+				i => this.SetCheckState(i, this.GetCheckState(i) == System.Windows.Forms.CheckState.Checked ? System.Windows.Forms.CheckState.Unchecked : System.Windows.Forms.CheckState.Checked),
+				System.Drawing.ContentAlignment.MiddleLeft, this.CheckedListSettings.ItemCheckArea);
 		}
 
 		/// <summary>The row's display text: its DisplayMember (the ValueMember when none is set, else the first visible column) cell.</summary>

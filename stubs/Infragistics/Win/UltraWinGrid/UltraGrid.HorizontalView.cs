@@ -20,12 +20,12 @@ namespace Infragistics.Win.UltraWinGrid
 			return this.ShowsBandsHorizontally && this.displayLayout.Bands.Cast<UltraGridBand>().Any(b => b.ParentBand == band && !b.HiddenResolved);
 		}
 
-		/// <summary>Where a child band's lines start in the horizontal view: right of the parent band's row selector and cells, one indent step on.</summary>
+		/// <summary>Where a child band's lines start in the horizontal view: right of the parent band's row selector and cells, one indent step and the layout's InterBandSpacing on.</summary>
 		private int HorizontalBandIndent(UltraGridBand band)
 		{
 			List<KeyValuePair<UltraGridColumn, Rectangle>> cells = this.GetCellBounds(band.ParentBand, 0);
 			int width = cells.Count == 0 ? 0 : cells.Max(c => c.Value.Right) - cells.Min(c => c.Value.Left);
-			return this.RowIndent(band.ParentBand) + this.RowSelectorWidth(band.ParentBand) + width + BandIndent;
+			return this.RowIndent(band.ParentBand) + this.RowSelectorWidth(band.ParentBand) + width + BandIndent + System.Math.Max(0, this.displayLayout.InterBandSpacing);
 		}
 	}
 }

@@ -252,14 +252,16 @@ namespace Infragistics.Win.UltraWinGrid
 			UltraGridRow row = preview.Row;
 			string text = AutoPreviewText(row);
 			int left = this.RowIndent(row.Band) + this.RowSelectorWidth(row.Band);
-			Rectangle bounds = new Rectangle(left, y, Math.Max(0, this.ClientSize.Width - left), this.LineHeight);
+			// A preview wraps onto up to its band's AutoPreviewMaxLines lines (UltraGrid.AutoPreviewLines.cs).
+			int lineCount = this.AutoPreviewLineCount(row);
+			Rectangle bounds = new Rectangle(left, y, Math.Max(0, this.ClientSize.Width - left), lineCount * this.LineHeight);
 			Appearance own = row.PreviewAppearance, layout = this.displayLayout.Override.RowPreviewAppearance;
 			Color back = !own.BackColor.IsEmpty ? own.BackColor : layout != null ? layout.BackColor : Color.Empty;
 			Color fore = !own.ForeColor.IsEmpty ? own.ForeColor : layout != null && !layout.ForeColor.IsEmpty ? layout.ForeColor : this.ForeColor;
 			if (!back.IsEmpty)
 				using (Brush brush = new SolidBrush(back))
 					graphics.FillRectangle(brush, bounds);
-			System.Windows.Forms.TextRenderer.DrawText(graphics, text, this.Font, Rectangle.Inflate(bounds, -3 - BandIndent, 0), fore, flags);
+			System.Windows.Forms.TextRenderer.DrawText(graphics, text, this.Font, Rectangle.Inflate(bounds, -3 - BandIndent, 0), fore, AutoPreviewFlags(flags, lineCount));
 			this.DrawCreatedElements(graphics, this.CreatedElement(typeof(RowAutoPreviewUIElement), row));
 			return true;
 		}
@@ -281,7 +283,7 @@ namespace Infragistics.Win.UltraWinGrid
 				if (preview != null)
 				{
 					int left = this.RowIndent(row.Band) + selector;
-					RowAutoPreviewUIElement element = new RowAutoPreviewUIElement(gridElement) { PrimaryContext = row, Rect = new Rectangle(left, y, Math.Max(0, this.ClientSize.Width - left), this.LineHeight) };
+					RowAutoPreviewUIElement element = new RowAutoPreviewUIElement(gridElement) { PrimaryContext = row, Rect = new Rectangle(left, y, Math.Max(0, this.ClientSize.Width - left), this.AutoPreviewLineCount(row) * this.LineHeight) };
 					// A creation filter is given the preview element and its text element, to whose children it may add (e.g. a button).
 					if (this.CreationFilter == null || !this.CreationFilter.BeforeCreateChildElements(element))
 					{

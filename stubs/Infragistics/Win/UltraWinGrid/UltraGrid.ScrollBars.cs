@@ -9,6 +9,7 @@ namespace Infragistics.Win.UltraWinGrid
 	public partial class UltraGrid
 	{
 		private VScrollBar vScrollBar;
+		private bool followingOffset;
 		private Infragistics.Win.UltraWinScrollBar.ScrollBarLook hookedScrollBarLook;
 
 		private void UpdateVerticalScrollBar(int linesHeight)
@@ -32,11 +33,19 @@ namespace Infragistics.Win.UltraWinGrid
 				{
 					if (this.scrollOffset == this.vScrollBar.Value)
 						return;
+					// A cancelled BeforeRowRegionScroll puts the bar back (the bar following the offset here scrolls without the events).
+					if (!this.followingOffset && !this.OnBeforeRowRegionScroll())
+					{
+						this.vScrollBar.Value = Math.Max(this.vScrollBar.Minimum, Math.Min(this.scrollOffset, this.vScrollBar.Maximum));
+						return;
+					}
 					this.EndCellEdit(true);
 					// A step up that lands inside a line goes back to that line's top (GetLines would move it on to the next line's, where it came from).
 					int top = Array.BinarySearch(this.spaceTops, this.vScrollBar.Value + this.FixedTopHeight);
 					this.scrollOffset = this.vScrollBar.Value < this.scrollOffset && top < -1 ? this.spaceTops[~top - 1] - this.FixedTopHeight : this.vScrollBar.Value;
 					this.Invalidate();
+					if (!this.followingOffset)
+						this.OnAfterRowRegionScroll();
 				};
 				this.Controls.Add(this.vScrollBar);
 			}
@@ -51,11 +60,13 @@ namespace Infragistics.Win.UltraWinGrid
 				this.vScrollBar.LargeChange = Math.Max(1, this.RowsAreaHeight - fixedHeight);
 				// A Maximum lowered below the value would clamp it, and the clamped value would come back as the offset: the value follows the offset first then.
 				int maximum = linesHeight - fixedHeight - 1, value = Math.Max(0, Math.Min(this.scrollOffset, maximum));
+				this.followingOffset = true;
 				if (this.vScrollBar.Value > maximum)
 					this.vScrollBar.Value = value;
 				this.vScrollBar.Maximum = maximum;
 				if (this.vScrollBar.Value != this.scrollOffset)
 					this.vScrollBar.Value = value;
+				this.followingOffset = false;
 			}
 			// The columns give up the scroll bar's width while it shows, so the lines are drawn again when it comes or goes.
 			if (this.vScrollBar.Visible != needed)

@@ -21,7 +21,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private LineSpace[] lineSpaces = new LineSpace[0];
 		private int[] spaceTops = new int[1];
 		private int[] lineTops = new int[0];
-		/// <summary>Each line's height: a row's RowHeight, a group-by row's lines, a line for the others.</summary>
+		/// <summary>Each line's height: a row's RowHeight, a group-by row's lines, a preview's lines (UltraGrid.AutoPreviewLines.cs), a line for the others.</summary>
 		private int[] lineHeights = new int[0];
 		private int fixedBottomStart;
 
@@ -58,16 +58,19 @@ namespace Infragistics.Win.UltraWinGrid
 			for (int i = 0; i < lines.Count; i++)
 			{
 				this.lineSpaces[i] = this.GetLineSpace(lines, i);
+				this.AddInterBandSpace(ref this.lineSpaces[i], i);
 				this.lineTops[i] = this.spaceTops[i] + this.lineSpaces[i].Before;
 				UltraGridRow row = lines[i] as UltraGridRow;
 				if (row == null || !this.rowHeights.TryGetValue(row, out this.lineHeights[i]))
-					this.lineHeights[i] = row is UltraGridGroupByRow ? this.GroupByRowLineCount((UltraGridGroupByRow)row) * this.lineHeight : this.lineHeight;
+					this.lineHeights[i] = row is UltraGridGroupByRow ? this.GroupByRowLineCount((UltraGridGroupByRow)row) * this.lineHeight
+						: lines[i] is AutoPreviewLine ? this.AutoPreviewLineCount(((AutoPreviewLine)lines[i]).Row) * this.lineHeight : this.lineHeight;
 				this.spaceTops[i + 1] = this.lineTops[i] + this.lineHeights[i] + this.lineSpaces[i].After;
 			}
 			// The top band's fixed rows on the bottom stay in view there, with the add row and the summaries below them.
 			this.fixedBottomStart = lines.Count;
 			int start = lines.Count;
-			while (start > 0 && (lines[start - 1] == this.rows.AddRow || lines[start - 1] == this.rows.TemplateAddRow || (lines[start - 1] is List<SummaryValue> && ((List<SummaryValue>)lines[start - 1])[0].ParentRows == this.rows)))
+			while (start > 0 && (lines[start - 1] == this.rows.AddRow || lines[start - 1] == this.rows.TemplateAddRow || (lines[start - 1] is List<SummaryValue> && ((List<SummaryValue>)lines[start - 1])[0].ParentRows == this.rows)
+				|| (lines[start - 1] is SummaryCaptionLine && ((SummaryCaptionLine)lines[start - 1]).Rows == this.rows)))
 				start--;
 			while (start > 0 && lines[start - 1] is UltraGridRow && ((UltraGridRow)lines[start - 1]).ParentCollection == this.rows && this.IsFixed((UltraGridRow)lines[start - 1]) && this.FixesOnBottom(this.rows.Band))
 				this.fixedBottomStart = --start;
@@ -82,7 +85,8 @@ namespace Infragistics.Win.UltraWinGrid
 			UltraGridRow row = line as UltraGridRow;
 			RowsCollection captionRows = line as RowsCollection;
 			List<SummaryValue> summaries = line as List<SummaryValue>;
-			RowsCollection rows = row != null ? row.ParentCollection : captionRows ?? (summaries != null && summaries.Count > 0 ? summaries[0].ParentRows : null);
+			SummaryCaptionLine summaryCaption = line as SummaryCaptionLine;
+			RowsCollection rows = row != null ? row.ParentCollection : captionRows ?? (summaries != null && summaries.Count > 0 ? summaries[0].ParentRows : summaryCaption != null ? summaryCaption.Rows : null);
 			// A data row has its RowSpacingBefore/After round it (its own, else the band's or the layout's); one that is neither the add row nor fixed no other space.
 			if (row != null && row.ListObject != null && !(row is UltraGridGroupByRow))
 			{
@@ -125,6 +129,12 @@ namespace Infragistics.Win.UltraWinGrid
 				else if (!this.FixesOnBottom(rows.Band) && last && row == fixedRows[fixedRows.Count - 1])
 					space.SeparatorAfter = separator(SpecialRowSeparator.FixedRows);
 			}
+			else if (summaryCaption != null)
+			{
+				// The summary footer's caption (UltraGrid.SummaryFooterCaption.cs) takes the space and the separator before its summaries.
+				space.Before = spacing(o => o.SummaryFooterSpacingBefore);
+				space.SeparatorBefore = summaryCaption.Top ? 0 : separator(SpecialRowSeparator.SummaryRow);
+			}
 			else if (summaries != null)
 			{
 				// The summaries (a footer: below the rows, unless a row of theirs follows) have their spacing; a separator divides them from the rows.
@@ -132,7 +142,7 @@ namespace Infragistics.Win.UltraWinGrid
 				while (end < lines.Count && lines[end] is List<SummaryValue>)
 					end++;
 				bool footer = !(end < lines.Count && lines[end] is UltraGridRow && ((UltraGridRow)lines[end]).ParentCollection == rows);
-				if (index == 0 || !(lines[index - 1] is List<SummaryValue>))
+				if (index == 0 || !(lines[index - 1] is List<SummaryValue> || lines[index - 1] is SummaryCaptionLine))
 				{
 					space.Before = spacing(o => o.SummaryFooterSpacingBefore);
 					space.SeparatorBefore = footer ? separator(SpecialRowSeparator.SummaryRow) : 0;

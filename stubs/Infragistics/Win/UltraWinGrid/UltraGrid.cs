@@ -90,7 +90,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private UltraGridCell lastCellDown;
 		private int lastCellDownTime;
 
-		/// <summary>A double click on a cell raises DoubleClickCell and DoubleClickRow (cell area), on a row selector DoubleClickRow (row selector area), on a row's preview line DoubleClickRow (preview area), on a column header DoubleClickHeader; on a row of a band that has a row edit template shown on a double click it shows the template for the row.</summary>
+		/// <summary>A double click on a cell raises DoubleClickCell and DoubleClickRow (cell area), on a row selector DoubleClickRow (row selector area), on a row's preview line DoubleClickRow (preview area), on a column header DoubleClickHeader (and on a header the user may edit its edit box: UltraGrid.HeaderEditing.cs); on a row of a band that has a row edit template shown on a double click it shows the template for the row.</summary>
 		protected override void OnMouseDoubleClick(MouseEventArgs e)
 		{
 			base.OnMouseDoubleClick(e);
@@ -108,6 +108,8 @@ namespace Infragistics.Win.UltraWinGrid
 			HeaderBase header = cell == null && selectorRow == null && e.Button == MouseButtons.Left ? this.HeaderAt(e.Location) : null;
 			if (header != null && this.DoubleClickHeader != null)
 				this.DoubleClickHeader(this, new DoubleClickHeaderEventArgs { Header = header });
+			if (cell == null && selectorRow == null && previewRow == null && e.Button == MouseButtons.Left)
+				this.OnEditableHeaderDoubleClick(e.Location);
 			if (cell != null && cell.Row.Band.RowEditTemplate != null && (this.RowEditTemplateUITypeOf(cell.Row.Band) & RowEditTemplateUIType.OnDoubleClickRow) != 0)
 				cell.Row.ShowEditTemplate();
 			// A double click on a cell not being edited expands or collapses its row.
@@ -373,7 +375,9 @@ namespace Infragistics.Win.UltraWinGrid
 					this.activeRow = value;
 					return;
 				}
-				// Leaving a row writes its changes (UltraGridRow.Update); a child row made active shows under its expanded parents.
+				// BeforeRowDeactivate can keep the row active. Leaving a row writes its changes (UltraGridRow.Update); a child row made active shows under its expanded parents.
+				if (!this.OnBeforeRowDeactivate())
+					return;
 				UltraGridRow previous = this.ActiveRow;
 				if (previous != null && IsFilterRow(previous))
 					this.ApplyPendingFilters(previous);
@@ -588,11 +592,17 @@ namespace Infragistics.Win.UltraWinGrid
 					if (e.Cancel)
 						return;
 				}
+				if (value != null && value.Row != this.ActiveRow && !this.OnBeforeRowDeactivate())
+					return;
 				this.EndCellEdit(true);
 				this.activeCell = value;
-				// The active row follows the active cell.
+				// The active row follows the active cell (BeforeRowDeactivate was asked above).
 				if (value != null)
-					this.ActiveRow = value.Row;
+				{
+					this.rowDeactivateAsked = true;
+					try { this.ActiveRow = value.Row; }
+					finally { this.rowDeactivateAsked = false; }
+				}
 				this.Redraw();
 				if (value != null && this.AfterCellActivate != null)
 					this.AfterCellActivate(this, EventArgs.Empty);
@@ -845,6 +855,9 @@ namespace Infragistics.Win.UltraWinGrid
 			if (header == null)
 				throw new ArgumentNullException("header");
 			this.EndHeaderEdit(true);
+			// Only the kinds of header the override lets the user edit (UltraGrid.HeaderEditing.cs).
+			if (!this.AllowsHeaderEditing(header))
+				return;
 			this.DisplayLayout.ActiveHeader = header;
 			System.Windows.Forms.TextBox box = new System.Windows.Forms.TextBox();
 			box.Text = ShownCaption(header);
@@ -1055,6 +1068,8 @@ namespace Infragistics.Win.UltraWinGrid
 				return this.ScrollToWholeLines(lines);
 			lines = new List<object>();
 			this.rowHeights.Clear();
+			this.childBandStarts.Clear();
+			this.childBandEnds.Clear();
 			this.lineHeight = this.LineHeight;
 			this.AddCaptionLine(lines);
 			this.AddGroupByBoxLines(lines);
@@ -1161,7 +1176,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (addRow && addRowOnTop)
 				lines.Add(rows.AddRow ?? rows.TemplateAddRow);
 			// A summary line (a List<SummaryValue>) lists the summaries shown on it.
-			lines.AddRange(rows.SummaryValues.GetLines(true));
+			this.AddSummaryLines(rows, lines, true);
 			List<KeyValuePair<UltraGridColumn, Rectangle>> multiLine = this.AutoSizedMultiLineCells(rows.Band);
 			// Only rows sized to their multiline text are measured one by one; the band's other rows share one height, kept where it isn't a line's.
 			int bandHeight = -1;
@@ -1177,12 +1192,16 @@ namespace Infragistics.Win.UltraWinGrid
 				AddAutoPreviewLine(row, lines);
 				if (row.Expanded && (row.IsGroupByRow || this.displayLayout.ViewStyle != ViewStyle.SingleBand))
 					foreach (RowsCollection childRows in row.ChildRowsCollections)
+					{
+						int start = lines.Count;
 						if (this.AddChildBandLine(row, childRows, lines))
 							AddLines(childRows, lines);
+						this.MarkChildBandLines(row, lines, start);
+					}
 			}
 			if (addRow && !addRowOnTop)
 				lines.Add(rows.AddRow ?? rows.TemplateAddRow);
-			lines.AddRange(rows.SummaryValues.GetLines(false));
+			this.AddSummaryLines(rows, lines, false);
 		}
 
 		/// <summary>The lines a caption takes: as high as its turned text (TextOrientationResolved), else wrapped in the width where wrap, else one.</summary>
@@ -1295,6 +1314,10 @@ namespace Infragistics.Win.UltraWinGrid
 			int textColumns = columns.Count(c => !pictureButton(c) && !c.WidthSet);
 			int room = Math.Max(0, this.RowsAreaWidth - indent - buttonColumns * buttonWidth);
 			int width = textColumns == 0 ? 0 : Math.Max(0, room - setWidths) / textColumns / (this.LeavesRoomForChildBands(band) ? 2 : 1);
+			// Unless the columns are auto-fitted, those without a width of their own take the DefaultColWidth where one is set.
+			int defaultWidth = this.displayLayout.AutoFitStyle == AutoFitStyle.ResizeAllColumns ? 0 : this.DefaultColWidthOf(band);
+			if (defaultWidth > 0)
+				width = defaultWidth;
 			// Where the columns are auto-fitted, a set width that overruns the grid is narrowed to the room left (else the grid scrolls sideways).
 			int setUsed = 0;
 			List<KeyValuePair<UltraGridColumn, Rectangle>> bounds = new List<KeyValuePair<UltraGridColumn, Rectangle>>();
@@ -1307,7 +1330,7 @@ namespace Infragistics.Win.UltraWinGrid
 			foreach (UltraGridColumn column in columns)
 			{
 				int columnWidth = pictureButton(column) ? buttonWidth : column.WidthSet ? (fit > 0 ? (int)(column.Width * fit) : autoFit ? Math.Min(column.Width, Math.Max(0, room - setUsed)) : column.Width) : width;
-				if (!autoFit && !pictureButton(column) && !column.WidthSet)
+				if (!autoFit && !pictureButton(column) && !column.WidthSet && defaultWidth <= 0)
 					columnWidth = Math.Max(columnWidth, TextRenderer.MeasureText(column.Header.Caption ?? column.Key ?? string.Empty, this.Font).Width + 16);
 				if (!pictureButton(column) && !column.WidthSet)
 					column.ShownWidth = columnWidth;
@@ -1487,7 +1510,14 @@ namespace Infragistics.Win.UltraWinGrid
 			if (needed && this.hScrollBar == null)
 			{
 				this.hScrollBar = new HScrollBar { Dock = DockStyle.Bottom, SmallChange = 20 };
-				this.hScrollBar.ValueChanged += (sender, args) => { this.hScrollOffset = this.hScrollBar.Value; this.Invalidate(); };
+				this.hScrollBar.ValueChanged += (sender, args) =>
+				{
+					bool scrolls = this.hScrollOffset != this.hScrollBar.Value;
+					this.hScrollOffset = this.hScrollBar.Value;
+					this.Invalidate();
+					if (scrolls)
+						this.OnAfterColRegionScroll();
+				};
 				this.Controls.Add(this.hScrollBar);
 			}
 			if (this.hScrollBar == null)
@@ -1520,6 +1550,8 @@ namespace Infragistics.Win.UltraWinGrid
 			if (this.hScrollBar != null)
 				this.hScrollBar.Value = Math.Max(this.hScrollBar.Minimum, Math.Min(this.hScrollOffset, this.hScrollBar.Maximum));
 			this.Invalidate();
+			if (this.hScrollOffset != saved)
+				this.OnAfterColRegionScroll();
 		}
 
 		/// <summary>Draws the layout's back colour and background picture, the rows and their lines (OnPaint fades them by the layout's alpha level).</summary>
@@ -1558,7 +1590,8 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 				if (this.DrawCaptionLine(e.Graphics, lines, i) || this.DrawGroupByLine(e.Graphics, lines, i) || this.DrawAddNewBoxLine(e.Graphics, lines, i))
 					continue;
-				if (this.DrawFilterOperatorLine(e.Graphics, lines, i, flags) || this.DrawGroupHeaderLine(e.Graphics, lines, i, flags) || this.DrawBandHeaderLine(e.Graphics, lines, i, flags) || this.DrawChildBandLine(e.Graphics, lines, i, flags))
+				if (this.DrawFilterOperatorLine(e.Graphics, lines, i, flags) || this.DrawGroupHeaderLine(e.Graphics, lines, i, flags) || this.DrawBandHeaderLine(e.Graphics, lines, i, flags) || this.DrawChildBandLine(e.Graphics, lines, i, flags)
+					|| this.DrawSummaryCaptionLine(e.Graphics, lines, i, flags))
 					continue;
 				int y = this.LineTop(i);
 				if (y + HeaderLineCount(lines, i) * this.lineHeights[i] < 0 || y > this.ClientSize.Height)
@@ -1824,6 +1857,8 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 				if (cellFont != null)
 					cellFont.Dispose();
+				if (row != null && !filterRow && IsTemplateRow(row))
+					this.DrawTemplateAddRowPromptInField(e.Graphics, row, y, flags);
 				if (row != null)
 					e.Graphics.DrawLine(SystemPens.ControlLight, this.RowIndent(band), y + headerLines * this.lineHeights[i] - 1, this.ClientSize.Width, y + headerLines * this.lineHeights[i] - 1);
 			}
@@ -1987,6 +2022,12 @@ namespace Infragistics.Win.UltraWinGrid
 				base.OnMouseDown(e);
 				return;
 			}
+			// A press on the active header that the user may edit opens its edit box (UltraGrid.HeaderEditing.cs).
+			if (e.Button == MouseButtons.Left && this.OnEditableHeaderMouseDown(e.Location))
+			{
+				base.OnMouseDown(e);
+				return;
+			}
 			if (e.Button == MouseButtons.Left && this.OnCardAreaMouseDown(e.Location))
 			{
 				base.OnMouseDown(e);
@@ -2088,9 +2129,15 @@ namespace Infragistics.Win.UltraWinGrid
 			base.OnMouseWheel(e);
 			if (this.ScrollCardAreaAt(e.Location, -Math.Sign(e.Delta)))
 				return;
+			// BeforeRowRegionScroll comes (and can cancel) where the rows have room to scroll that way.
+			int offset = this.scrollOffset, target = Math.Max(0, Math.Min(offset - Math.Sign(e.Delta) * 3 * this.LineHeight, this.LinesHeight - this.RowsAreaHeight));
+			if (target == offset || !this.OnBeforeRowRegionScroll())
+				return;
 			this.scrollOffset -= Math.Sign(e.Delta) * 3 * this.LineHeight;
 			this.GetLines();
 			this.Redraw();
+			if (this.scrollOffset != offset)
+				this.OnAfterRowRegionScroll();
 		}
 
 		protected override void OnResize(EventArgs e)
@@ -2151,13 +2198,12 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.editControl == null ? null : this.editControl.Text; }
 		}
 
-		/// <summary>The template add row shows the band's (else the layout's) prompt in its prompt appearance's colour while none of its cells is active.</summary>
+		/// <summary>The template add row shows the band's (else the layout's) prompt in its prompt appearance's colour, across the row where no SpecialRowPromptField column shows it, while none of its cells is active.</summary>
 		private bool DrawTemplateAddRowPrompt(Graphics graphics, UltraGridRow row, int y, TextFormatFlags flags)
 		{
-			string prompt = this.BandOverride(row.Band).TemplateAddRowPrompt;
-			if (string.IsNullOrEmpty(prompt))
-				prompt = this.displayLayout.Override.TemplateAddRowPrompt;
-			if (string.IsNullOrEmpty(prompt) || (this.activeCell != null && this.activeCell.Row == row))
+			string prompt = this.TemplateAddRowPromptText(row.Band);
+			// A prompt in its SpecialRowPromptField column is drawn in that cell of the row (UltraGrid.SpecialRowPrompt.cs).
+			if (string.IsNullOrEmpty(prompt) || (this.activeCell != null && this.activeCell.Row == row) || this.SpecialRowPromptColumn(row.Band) != null)
 				return false;
 			Rectangle bounds = new Rectangle(this.RowIndent(row.Band) + 3, y, this.ClientSize.Width - this.RowIndent(row.Band) - 6, this.LineHeight);
 			TextRenderer.DrawText(graphics, prompt, this.Font, bounds, AppearanceFore(this.displayLayout.Override.TemplateAddRowPromptAppearance, SystemColors.GrayText), flags);
@@ -2358,6 +2404,8 @@ namespace Infragistics.Win.UltraWinGrid
 				this.AttachAutoComplete(combo, cell, items);
 				control = combo;
 			}
+			else if (!filterCell && !string.IsNullOrEmpty(cell.Column.MaskInput) && cell.Column.EditorComponent == null && cell.Column.EditorControl == null)
+				control = this.MaskedCellEditor(cell);
 			else if (!filterCell && (cell.Column.Style == ColumnStyle.DropDownList || (cell.Column.Style == ColumnStyle.Default && cell.Column.EditorComponent == null && cell.Column.EditorControl == null)
 				|| (cell.Column.EditorComponent ?? cell.Column.EditorControl) is DateTimePicker) && cell.Value is DateTime)
 			{
@@ -2534,7 +2582,7 @@ namespace Infragistics.Win.UltraWinGrid
 			{
 				checks[i] = !checks[i];
 				changed = true;
-			}, editor.CheckedListSettings.CheckBoxAlignment);
+			}, editor.CheckedListSettings.CheckBoxAlignment, editor.CheckedListSettings.ItemCheckArea);
 			menu.Closed += (s, e) =>
 			{
 				if (e.CloseReason == ToolStripDropDownCloseReason.ItemClicked)
@@ -3046,13 +3094,18 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 			if (index < this.fixedLineCount || index >= this.fixedBottomStart)
 				return;
-			// A row of several lines is scrolled into view whole.
-			int end = index + HeaderLineCount(lines, index) - 1;
+			// A row of several lines is scrolled into view whole (unless BeforeRowRegionScroll cancels).
+			int end = index + HeaderLineCount(lines, index) - 1, offset = this.scrollOffset;
 			if (this.LineTop(index) < this.FixedTopHeight)
-				this.scrollOffset = this.lineTops[index] - this.FixedTopHeight;
+				offset = this.lineTops[index] - this.FixedTopHeight;
 			else if (this.LineTop(end) + this.lineHeights[end] > this.RowsAreaHeight - this.FixedBottomHeight)
-				this.scrollOffset = this.lineTops[end] + this.lineHeights[end] - this.RowsAreaHeight + this.FixedBottomHeight;
+				offset = this.lineTops[end] + this.lineHeights[end] - this.RowsAreaHeight + this.FixedBottomHeight;
+			bool scrolls = offset != this.scrollOffset && this.OnBeforeRowRegionScroll();
+			if (scrolls)
+				this.scrollOffset = offset;
 			this.Redraw();
+			if (scrolls)
+				this.OnAfterRowRegionScroll();
 		}
 
 		private bool ActiveCellIsCheckBox
@@ -3067,11 +3120,13 @@ namespace Infragistics.Win.UltraWinGrid
 			return key == Keys.Up || key == Keys.Down || key == Keys.Left || key == Keys.Right || (key == Keys.Tab && this.ActiveCellIsCheckBox) || base.IsInputKey(keyData);
 		}
 
-		/// <summary>Keys: F2 edits the active cell; up and down move the active row, left and right the active cell, the paging keys (UltraGrid.PagingKeys.cs) both; Delete deletes rows.</summary>
+		/// <summary>Keys: F2 edits the active header where the user may edit it (UltraGrid.HeaderEditing.cs), else the active cell; up and down move the active row, left and right the active cell, the paging keys (UltraGrid.PagingKeys.cs) both; Delete deletes rows.</summary>
 		protected override void OnKeyDown(KeyEventArgs e)
 		{
 			base.OnKeyDown(e);
 			if (e.Handled || this.editControl != null)
+				return;
+			if (this.OnEditableHeaderKey(e.KeyCode))
 				return;
 			if (e.KeyCode == Keys.F2)
 				this.BeginCellEdit(this.activeCell, null);

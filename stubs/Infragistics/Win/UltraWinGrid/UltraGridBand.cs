@@ -4,10 +4,12 @@ namespace Infragistics.Win.UltraWinGrid
 	public class UltraGridBand
 	{
 		public UltraGridRowEditTemplate RowEditTemplate { get; set; }
-		public string SummaryFooterCaption { get; set; }
+		public string SummaryFooterCaption { get { return this.summaryFooterCaption; } set { this.summaryFooterCaption = value; this.InvalidateGrid(); } }
+		private string summaryFooterCaption;
 		public bool Expandable { get; set; } = true;
 		public int LevelCount { get; set; } = 1;
-		public int AutoPreviewMaxLines { get; set; }
+		public int AutoPreviewMaxLines { get { return this.autoPreviewMaxLines; } set { this.autoPreviewMaxLines = value; this.InvalidateGrid(); } }
+		private int autoPreviewMaxLines;
 		public int ColHeaderLines { get; set; } = 1;
 		private readonly ColumnsCollection columns = new ColumnsCollection();
 
@@ -396,7 +398,8 @@ namespace Infragistics.Win.UltraWinGrid
 			context.UnresolvedProps = flags;
 		}
 		public string AddButtonCaption { get; set; }
-		public string SpecialRowPromptField { get; set; }
+		public string SpecialRowPromptField { get { return this.specialRowPromptField; } set { this.specialRowPromptField = value; this.InvalidateGrid(); } }
+		private string specialRowPromptField;
 		public ColumnFiltersCollection ColumnFilters { get { return this.columnFilters ?? (this.columnFilters = new ColumnFiltersCollection(this)); } }
 		private ColumnFiltersCollection columnFilters;
 	}

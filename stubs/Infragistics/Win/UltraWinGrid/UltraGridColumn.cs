@@ -316,6 +316,9 @@ namespace Infragistics.Win.UltraWinGrid
 				if (index >= 0)
 					return text;
 			}
+			// A column with a MaskInput shows its values through the mask (UltraGrid.MaskedCellText).
+			if (!string.IsNullOrEmpty(this.MaskInput))
+				return UltraGrid.MaskedCellText(this, value);
 			System.IFormattable formattable = value as System.IFormattable;
 			if (formattable != null && !string.IsNullOrEmpty(this.Format))
 				return formattable.ToString(this.Format, null);

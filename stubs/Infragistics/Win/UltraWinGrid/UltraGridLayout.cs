@@ -174,7 +174,8 @@ namespace Infragistics.Win.UltraWinGrid
 
 		/// <summary>True for a copy of a layout made for printing or exporting; the stand-in grids export their display layout itself.</summary>
 		public bool IsExportLayout { get; internal set; }
-		public int InterBandSpacing { get; set; }
+		public int InterBandSpacing { get { return this.interBandSpacing; } set { this.interBandSpacing = value; if (this.Grid != null) this.Grid.Invalidate(); } }
+		private int interBandSpacing;
 		/// <summary>The number of band levels shown; 0 for all.</summary>
 		public int MaxBandDepth { get; set; }
 		public System.Drawing.Color RowConnectorColor { get; set; }

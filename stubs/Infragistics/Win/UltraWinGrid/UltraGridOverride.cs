@@ -135,7 +135,9 @@ namespace Infragistics.Win.UltraWinGrid
 		public AllowColSwapping AllowColSwapping { get; set; }
 		public FixedRowIndicator FixedRowIndicator { get { return this.fixedRowIndicator; } set { this.fixedRowIndicator = value; this.Repaint(); } }
 		private FixedRowIndicator fixedRowIndicator;
-		public int DefaultColWidth { get; set; }
+		/// <summary>The width of the columns that have no width of their own (0: they share the grid's width).</summary>
+		public int DefaultColWidth { get { return this.defaultColWidth; } set { this.defaultColWidth = value; this.Repaint(); } }
+		private int defaultColWidth;
 		public AllowMultiCellOperation AllowMultiCellOperations { get; set; }
 		public AllowAddNew AllowAddNew { get { return this.allowAddNew; } set { this.allowAddNew = value; this.Repaint(); } }
 		private AllowAddNew allowAddNew;
@@ -268,7 +270,8 @@ namespace Infragistics.Win.UltraWinGrid
 		private Appearance noRowsInDataSourceMessageAppearance;
 		public int RowSelectorWidth { get { return this.rowSelectorWidth; } set { this.rowSelectorWidth = value; this.Repaint(); } }
 		private int rowSelectorWidth;
-		public DefaultableBoolean SummaryFooterCaptionVisible { get; set; }
+		public DefaultableBoolean SummaryFooterCaptionVisible { get { return this.summaryFooterCaptionVisible; } set { this.summaryFooterCaptionVisible = value; this.Repaint(); } }
+		private DefaultableBoolean summaryFooterCaptionVisible;
 		public UIElementBorderStyle BorderStyleSummaryFooter { get; set; }
 		public UIElementBorderStyle BorderStyleSpecialRowSeparator { get { return this.borderStyleSpecialRowSeparator; } set { this.borderStyleSpecialRowSeparator = value; this.Repaint(); } }
 		private UIElementBorderStyle borderStyleSpecialRowSeparator;

@@ -15,6 +15,10 @@ namespace Infragistics.Win.UltraWinOfficeNavBar
 		private NavBarItem peekItem;
 		private Control peekContentParent;
 		private readonly Timer showTimer = new Timer();
+		/// <summary>Watches the pointer while a peek is open, for AutoHideDelay.</summary>
+		private readonly Timer hideTimer = new Timer { Interval = 100 };
+		/// <summary>When (Environment.TickCount) the pointer was last over the open peek or its item.</summary>
+		private int pointerLastOverPeek;
 
 		public UltraOfficeNavBar()
 		{
@@ -26,6 +30,7 @@ namespace Infragistics.Win.UltraWinOfficeNavBar
 				if (this.hoverItem != null)
 					this.OpenPeek(this.hoverItem);
 			};
+			this.hideTimer.Tick += (sender, e) => this.AutoHidePeek();
 		}
 
 		public event EventHandler<SelectedItemChangedEventArgs> SelectedItemChanged;
@@ -53,7 +58,7 @@ namespace Infragistics.Win.UltraWinOfficeNavBar
 		private OverflowLocation overflowLocation;
 		/// <summary>Milliseconds the mouse rests on an item before its peek opens.</summary>
 		public int AutoShowDelay { get; set; } = 500;
-		/// <summary>Milliseconds before a peek the mouse left closes (kept; the stand-in's peek closes when it loses focus).</summary>
+		/// <summary>Milliseconds a peek stays open once the pointer is over neither it nor its item (it also closes when it loses focus).</summary>
 		public int AutoHideDelay { get; set; } = 300;
 		/// <summary>How many items are shown (0: all).</summary>
 		public int MaxVisibleItems { get { return this.maxVisibleItems; } set { this.maxVisibleItems = value; this.Invalidate(); } }
@@ -315,6 +320,24 @@ namespace Infragistics.Win.UltraWinOfficeNavBar
 			this.peekForm = peek;
 			this.peekItem = item;
 			peek.Show(this.FindForm());
+			this.pointerLastOverPeek = Environment.TickCount;
+			this.hideTimer.Start();
+		}
+
+		/// <summary>Closes the open peek once the pointer has been away from it and its item for AutoHideDelay.</summary>
+		private void AutoHidePeek()
+		{
+			if (this.peekForm == null)
+			{
+				this.hideTimer.Stop();
+				return;
+			}
+			Point pointer = Cursor.Position;
+			int index = this.ShownItems().IndexOf(this.peekItem);
+			if (this.peekForm.Bounds.Contains(pointer) || (index >= 0 && this.RectangleToScreen(this.ItemRect(index, this.ShownItems().Count)).Contains(pointer)))
+				this.pointerLastOverPeek = Environment.TickCount;
+			else if (Environment.TickCount - this.pointerLastOverPeek >= this.AutoHideDelay)
+				this.ClosePeek();
 		}
 
 		private Button CaptionButton(NavBarItem item, PeekCaptionEditorButton button, Label captionText, DockStyle dock)
@@ -365,6 +388,7 @@ namespace Infragistics.Win.UltraWinOfficeNavBar
 			if (disposing)
 			{
 				this.showTimer.Dispose();
+				this.hideTimer.Dispose();
 				this.ClosePeek();
 			}
 			base.Dispose(disposing);

@@ -6,81 +6,14 @@ using Infragistics.Win.UltraWinSchedule.CalendarCombo;
 
 namespace Infragistics.Win.UltraWinSchedule
 {
-	public class UltraCalendarCombo : DateTimePicker, ISupportInitialize
+	public partial class UltraCalendarCombo : DateTimePicker, ISupportInitialize
 	{
 		public UltraCalendarCombo()
 		{
 			base.Format = DateTimePickerFormat.Custom;
 			// Until a Format is set the date shows as a short date.
 			this.CustomFormat = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern;
-			Infragistics.Win.UltraWinEditors.UltraDateTimeEditor.ShowCalendarDays(this);
-			MonthCalendar calendar = this.DropDownCalendar;
-			if (calendar != null)
-			{
-				calendar.Paint += this.PaintDateButtons;
-				calendar.MouseDown += this.ClickDateButton;
-				// A day picked in the drop-down fills an empty control, also where it is the date the picker still holds.
-				calendar.DateSelected += delegate(object sender, DateRangeEventArgs e)
-				{
-					if (this.isNull)
-						this.Value = e.Start;
-				};
-			}
-		}
-
-		/// <summary>The drop-down calendar (Mono's, the picker's own).</summary>
-		private MonthCalendar DropDownCalendar
-		{
-			get { return typeof(DateTimePicker).GetField("month_calendar", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic)?.GetValue(this) as MonthCalendar; }
-		}
-
-		/// <summary>The date button area: the drop-down calendar's bottom (today) line, while DateButtonAreaVisible and there are date buttons; else empty.</summary>
-		private System.Drawing.Rectangle DateButtonArea(MonthCalendar calendar)
-		{
-			int bottom = calendar.ClientSize.Height, x = calendar.ClientSize.Width / 2;
-			while (bottom > 0 && calendar.HitTest(x, bottom - 1).HitArea != MonthCalendar.HitArea.TodayLink)
-				bottom--;
-			int top = bottom;
-			while (top > 0 && calendar.HitTest(x, top - 1).HitArea == MonthCalendar.HitArea.TodayLink)
-				top--;
-			return this.DateButtonAreaVisible && this.DateButtons.Count > 0 ? new System.Drawing.Rectangle(0, top, calendar.ClientSize.Width, bottom - top) : System.Drawing.Rectangle.Empty;
-		}
-
-		/// <summary>The bounds of the date button (equal shares of the area).</summary>
-		private System.Drawing.Rectangle DateButtonBounds(System.Drawing.Rectangle area, int index)
-		{
-			int width = area.Width / this.DateButtons.Count;
-			return new System.Drawing.Rectangle(area.X + index * width, area.Y, width, area.Height);
-		}
-
-		/// <summary>Draws the date buttons over the drop-down calendar's today line, each with its caption ("Today" for a Today button without one).</summary>
-		private void PaintDateButtons(object sender, PaintEventArgs e)
-		{
-			System.Drawing.Rectangle area = this.DateButtonArea((MonthCalendar)sender);
-			for (int i = 0; !area.IsEmpty && i < this.DateButtons.Count; i++)
-			{
-				DateButton button = this.DateButtons[i];
-				System.Drawing.Rectangle bounds = this.DateButtonBounds(area, i);
-				ControlPaint.DrawButton(e.Graphics, bounds, ButtonState.Normal);
-				TextRenderer.DrawText(e.Graphics, string.IsNullOrEmpty(button.Caption) && button.Type == DateButtonType.Today ? "Today" : button.Caption, ((Control)sender).Font, bounds, System.Drawing.SystemColors.ControlText,
-					TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.EndEllipsis);
-			}
-		}
-
-		/// <summary>A click on a date button picks its date (today for a Today button), activates or selects that day of the CalendarInfo as its Action says, and closes the drop-down.</summary>
-		private void ClickDateButton(object sender, MouseEventArgs e)
-		{
-			System.Drawing.Rectangle area = this.DateButtonArea((MonthCalendar)sender);
-			if (e.Button != MouseButtons.Left || !area.Contains(e.Location))
-				return;
-			DateButton button = this.DateButtons[Math.Min(this.DateButtons.Count - 1, (e.X - area.X) * this.DateButtons.Count / Math.Max(1, area.Width))];
-			DateTime date = button.Type == DateButtonType.Today ? DateTime.Today : button.Date.Date;
-			if (this.CalendarInfo != null && button.Action != DateButtonAction.None)
-				this.CalendarInfo.ActivateDay(date);
-			if (this.CalendarInfo != null && button.Action == DateButtonAction.SelectDay)
-				this.CalendarInfo.GetDay(date, true).Selected = true;
-			this.Value = date;
-			typeof(DateTimePicker).GetMethod("HideMonthCalendar", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic)?.Invoke(this, null);
+			this.Appearance = new Appearance();
 		}
 
 		public DateButtonsCollection DateButtons { get; } = new DateButtonsCollection();
@@ -107,7 +40,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// </summary>
 		private void Spin(int direction)
 		{
-			if (this.isNull)
+			if (this.isNull || this.ReadOnly)
 				return;
 			int n = direction * Math.Max(1, this.SpinButtonIncrementValue);
 			DateTime date = base.Value;
@@ -131,7 +64,11 @@ namespace Infragistics.Win.UltraWinSchedule
 		public new string Format
 		{
 			get { return this.CustomFormat; }
-			set { this.CustomFormat = value; }
+			set
+			{
+				this.CustomFormat = value;
+				this.Invalidate();
+			}
 		}
 
 		private bool isNull, settingValue;
@@ -183,9 +120,20 @@ namespace Infragistics.Win.UltraWinSchedule
 			base.OnValueChanged(eventargs);
 		}
 
-		/// <summary>Delete or Backspace empties the control where it allows no date.</summary>
+		/// <summary>Delete or Backspace empties the control where it allows no date; F4 or Alt+Down drops the calendar down; a read-only control takes no other key.</summary>
 		protected override void OnKeyDown(System.Windows.Forms.KeyEventArgs e)
 		{
+			if (e.KeyCode == System.Windows.Forms.Keys.F4 || (e.KeyCode == System.Windows.Forms.Keys.Down && e.Alt))
+			{
+				this.ToggleDropDown();
+				e.Handled = true;
+				return;
+			}
+			if (this.ReadOnly && e.KeyCode != System.Windows.Forms.Keys.Tab)
+			{
+				e.Handled = true;
+				return;
+			}
 			if ((e.KeyCode == System.Windows.Forms.Keys.Delete || e.KeyCode == System.Windows.Forms.Keys.Back) && this.AllowNull && !this.ReadOnly)
 			{
 				this.Value = null;
@@ -196,18 +144,24 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		/// <summary>An empty control shows its NullDateLabel (nothing by default) where the date shows. Mono's picker fills its face in the
-		/// window colour whatever its BackColor: a back colour of its own (a validator's error look) is filled here, the date over it.</summary>
+		/// window colour whatever its BackColor: a back colour of its own (a validator's error look) is filled here, the date over it. The date
+		/// is drawn here too where the Appearance gives a font of its own or TextPadding moves it in from the edges.</summary>
 		protected override void OnPaint(System.Windows.Forms.PaintEventArgs e)
 		{
 			base.OnPaint(e);
 			bool ownBack = this.BackColor != System.Drawing.SystemColors.Window;
-			if (!this.isNull && !ownBack)
+			System.Drawing.Font font = AppearancePainting.CreateFont(this.Font, this.Appearance.FontData);
+			if (!this.isNull && !ownBack && font == null && this.TextPadding.IsEmpty)
 				return;
 			System.Drawing.Rectangle text = new System.Drawing.Rectangle(2, 2, Math.Max(0, this.ClientSize.Width - System.Windows.Forms.SystemInformation.VerticalScrollBarWidth - 6), Math.Max(0, this.ClientSize.Height - 4));
 			using (System.Drawing.SolidBrush back = new System.Drawing.SolidBrush(ownBack ? this.BackColor : System.Drawing.SystemColors.Window))
 				e.Graphics.FillRectangle(back, text);
-			System.Windows.Forms.TextRenderer.DrawText(e.Graphics, this.isNull ? this.NullDateLabel ?? string.Empty : this.Text, this.Font, text, ownBack ? this.ForeColor : System.Drawing.SystemColors.WindowText,
-				System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.SingleLine);
+			// The padding moves the text in from the left, and from the top and bottom as far as the control's height leaves room.
+			int padY = Math.Max(0, Math.Min(this.TextPadding.Height, (text.Height - (font ?? this.Font).Height) / 2));
+			text = new System.Drawing.Rectangle(text.X + this.TextPadding.Width, text.Y + padY, Math.Max(0, text.Width - this.TextPadding.Width), text.Height - 2 * padY);
+			using (font)
+				System.Windows.Forms.TextRenderer.DrawText(e.Graphics, this.isNull ? this.NullDateLabel ?? string.Empty : this.Text, font ?? this.Font, text, ownBack ? this.ForeColor : System.Drawing.SystemColors.WindowText,
+					System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.SingleLine | System.Windows.Forms.TextFormatFlags.NoPadding);
 		}
 
 		private string nullDateLabel;
@@ -222,9 +176,7 @@ namespace Infragistics.Win.UltraWinSchedule
 				this.Invalidate();
 			}
 		}
-		public Appearance Appearance { get; set; } = new Appearance();
 		public UltraCalendarLook CalendarLook { get; set; }
-		public new bool ReadOnly { get; set; }
 		public bool WeekNumbersVisible { get; set; }
 		public DefaultableBoolean YearScrollButtonsVisible { get; set; }
 		public bool UseAlternateMonthAppearances { get; set; }
@@ -232,15 +184,12 @@ namespace Infragistics.Win.UltraWinSchedule
 		public bool PlaceHoldersVisible { get; set; }
 		public bool OverrideFontSettings { get; set; } = true;
 		public bool MonthHeadersVisible { get; set; } = true;
-		public bool DropDownAlignRight { get; set; }
 		public bool DateButtonAreaVisible { get; set; } = true;
 		public bool AutoSelect { get; set; } = true;
-		public bool AutoCloseUp { get; set; } = true;
 		public bool AllowWeekSelection { get; set; }
 		public bool AllowMonthSelection { get; set; }
 		public bool AllowMonthPopup { get; set; } = true;
 		public TipStyleDay TipStyle { get; set; } = TipStyleDay.Default;
-		public System.Drawing.Size TextPadding { get; set; }
 		public System.Drawing.Size MonthPadding { get; set; }
 		public System.Drawing.Size MonthHeaderPadding { get; set; }
 		public System.Drawing.Size MonthDimensions { get; set; } = new System.Drawing.Size(1, 1);
@@ -248,7 +197,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		public DefaultableBoolean MonthScrollButtonsVisible { get; set; }
 		public MonthOrientation MonthOrientation { get; set; }
 		public MonthHeaderCaptionStyle MonthHeaderCaptionStyle { get; set; } = MonthHeaderCaptionStyle.LongDescription;
-		public DayOfWeekDisplayStyle DayOfWeekDisplayStyle { get; set; }
+		public DayOfWeekDisplayStyle DayOfWeekDisplayStyle { get; set; } = DayOfWeekDisplayStyle.AllMonths;
 		public DayOfWeekCaptionStyle DayOfWeekCaptionStyle { get; set; }
 		public DayDisplayStyle DayDisplayStyle { get; set; }
 		public DateSelectionType DateSelectionType { get; set; }

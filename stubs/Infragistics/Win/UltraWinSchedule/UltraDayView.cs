@@ -5,7 +5,7 @@ namespace Infragistics.Win.UltraWinSchedule
 	/// The stand-in draws no columns, so the counts of the columns in view are 0; a "Resolved" setting is the one set,
 	/// with Default counting as True.
 	/// </summary>
-	public class UltraDayView : ControlWithActivityBase, Infragistics.Shared.ISelectionManager
+	public partial class UltraDayView : ControlWithActivityBase, Infragistics.Shared.ISelectionManager
 	{
 		public Infragistics.Win.Appearance TimeSlotDescriptorAppearance { get; } = new Infragistics.Win.Appearance();
 		public UIElementBorderStyle BorderStyle { get; set; }
@@ -68,12 +68,11 @@ namespace Infragistics.Win.UltraWinSchedule
 		private System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>> AllDayLayout()
 		{
 			System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>> layout = new System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>>();
-			VisibleDaysCollection days = this.VisibleDays;
-			System.Collections.Generic.List<Owner> owners = this.ShownOwners();
-			int width = System.Math.Max(1, (this.SlotsRight - DescriptorWidth) / System.Math.Max(1, days.Count * owners.Count)), area = this.AllDayAreaHeight;
-			for (int column = 0; column < days.Count * owners.Count; column++)
+			System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<VisibleDay, Owner>> columns = this.Columns();
+			int width = System.Math.Max(1, (this.SlotsRight - DescriptorWidth) / System.Math.Max(1, columns.Count)), area = this.AllDayAreaHeight;
+			for (int column = 0; column < columns.Count; column++)
 			{
-				System.Collections.Generic.List<Appointment> events = this.AllDayEvents(days[column / owners.Count].Date, owners[column % owners.Count].Key);
+				System.Collections.Generic.List<Appointment> events = this.AllDayEvents(columns[column].Key.Date, columns[column].Value.Key);
 				for (int i = this.allDayScroll; i < events.Count && (i - this.allDayScroll) * AllDayLineHeight < area; i++)
 					layout.Add(new System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>(events[i],
 						new System.Drawing.Rectangle(DescriptorWidth + column * width + 2, HeaderHeight + 1 + (i - this.allDayScroll) * AllDayLineHeight, width - 5, AllDayLineHeight - 2)));
@@ -173,8 +172,6 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		private bool arrangingAllDayScrollBar;
-		public DayViewGroupingStyle GroupingStyle { get; set; }
-		public DayViewColumnScrolling ColumnScrolling { get; set; }
 		public DefaultableBoolean AllowColumnResizing { get; set; }
 		public DefaultableBoolean ShowOwnerHeader { get; set; }
 		public int MaximumVisibleDays { get; set; }
@@ -202,7 +199,10 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 			foreach (VisibleDay day in this.VisibleDays)
 				if (day.Date == date.Date)
+				{
+					this.ScrollColumnIntoView(date, owner);
 					return;
+				}
 			this.CalendarInfo.SelectedDateRanges.Clear();
 			this.CalendarInfo.SelectedDateRanges.Add(date);
 			this.Invalidate();
@@ -452,7 +452,7 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		// A time slot's and the day headers' heights (half as high again under touch metrics).
 		private int SlotHeight { get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 18); } }
-		private int HeaderHeight { get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 20); } }
+		private int HeaderHeight { get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 20) * (this.GroupHeadingsShown ? 2 : 1); } }
 
 		private System.Windows.Forms.VScrollBar slotScrollBar;
 		private bool arrangingSlotScrollBar;
@@ -485,6 +485,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			base.OnResize(e);
 			this.ArrangeSlotScrolling();
 			this.ArrangeGroupScrolling();
+			this.ArrangeColumnScrolling();
 			this.Invalidate();
 		}
 
@@ -569,7 +570,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			get
 			{
 				int groups = System.Math.Max(1, this.CalendarInfo.VisibleOwners.Count);
-				return this.GroupsInView(groups) < groups ? Infragistics.Win.Touch.UltraTouchProvider.Scale(this, System.Windows.Forms.SystemInformation.HorizontalScrollBarHeight) : 0;
+				return (this.GroupsInView(groups) < groups ? Infragistics.Win.Touch.UltraTouchProvider.Scale(this, System.Windows.Forms.SystemInformation.HorizontalScrollBarHeight) : 0) + this.ColumnScrollHeight;
 			}
 		}
 
@@ -600,8 +601,12 @@ namespace Infragistics.Win.UltraWinSchedule
 				if (!needed)
 					return;
 				this.firstGroup = System.Math.Max(0, System.Math.Min(this.firstGroup, groups - inView));
-				SetScrollBar(this.groupScrollBar, new System.Drawing.Rectangle(DescriptorWidth, this.ClientSize.Height - this.GroupScrollHeight, System.Math.Max(0, this.SlotsRight - DescriptorWidth), this.GroupScrollHeight),
+				SetScrollBar(this.groupScrollBar, new System.Drawing.Rectangle(DescriptorWidth, this.ClientSize.Height - this.GroupScrollHeight, System.Math.Max(0, this.SlotsRight - DescriptorWidth), this.GroupScrollHeight - this.ColumnScrollHeight),
 					groups - 1, inView, this.firstGroup);
+				// OnePage and TwoOrMoreGroupsPerPage move the groups a page at a time.
+				int groupStep = this.ColumnScrolling == DayViewColumnScrolling.OnePage || this.ColumnScrolling == DayViewColumnScrolling.TwoOrMoreGroupsPerPage ? inView : 1;
+				if (this.groupScrollBar.SmallChange != groupStep)
+					this.groupScrollBar.SmallChange = groupStep;
 			}
 			finally
 			{
@@ -609,22 +614,20 @@ namespace Infragistics.Win.UltraWinSchedule
 			}
 		}
 
-		/// <summary>The column under the point: its day and owner (a column for each owner of each day); false outside the slots.</summary>
+		/// <summary>The column under the point: its day and owner (a column for each owner of each day, in view); false outside the slots.</summary>
 		private bool ColumnFromPoint(System.Drawing.Point point, out System.DateTime? time, out Owner owner)
 		{
 			time = null;
 			owner = null;
-			VisibleDaysCollection days = this.VisibleDays;
-			System.Collections.Generic.List<Owner> owners = this.ShownOwners();
-			int columns = days.Count * owners.Count;
-			if (point.X < DescriptorWidth || point.Y < this.SlotsTop || columns == 0)
+			System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<VisibleDay, Owner>> columns = this.Columns();
+			if (point.X < DescriptorWidth || point.Y < this.SlotsTop || columns.Count == 0)
 				return false;
-			int column = (point.X - DescriptorWidth) / System.Math.Max(1, (this.SlotsRight - DescriptorWidth) / columns);
+			int column = (point.X - DescriptorWidth) / System.Math.Max(1, (this.SlotsRight - DescriptorWidth) / columns.Count);
 			int slot = this.TopSlotIndex + (point.Y - this.SlotsTop) / SlotHeight;
-			if (column >= columns || slot >= this.TimeSlots.Count)
+			if (column >= columns.Count || slot >= this.TimeSlots.Count)
 				return false;
-			time = days[column / owners.Count].Date.Add(this.SlotStart(slot));
-			owner = owners[column % owners.Count];
+			time = columns[column].Key.Date.Add(this.SlotStart(slot));
+			owner = columns[column].Value;
 			return true;
 		}
 
@@ -656,9 +659,9 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>In the all-day event area a drag goes to the column's day (an all-day event is dragged by days).</summary>
 		protected override System.DateTime? DragTimeFromPoint(System.Drawing.Point point)
 		{
-			int columns = this.VisibleDays.Count * this.ShownOwners().Count;
-			if (point.Y >= HeaderHeight && point.Y < this.SlotsTop && point.X >= DescriptorWidth && point.X < this.SlotsRight && columns > 0)
-				return this.VisibleDays[System.Math.Min(columns - 1, (point.X - DescriptorWidth) / System.Math.Max(1, (this.SlotsRight - DescriptorWidth) / columns)) / this.ShownOwners().Count].Date;
+			System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<VisibleDay, Owner>> columns = this.Columns();
+			if (point.Y >= HeaderHeight && point.Y < this.SlotsTop && point.X >= DescriptorWidth && point.X < this.SlotsRight && columns.Count > 0)
+				return columns[System.Math.Min(columns.Count - 1, (point.X - DescriptorWidth) / System.Math.Max(1, (this.SlotsRight - DescriptorWidth) / columns.Count))].Key.Date;
 			return this.SlotTimeFromPoint(point);
 		}
 
@@ -667,18 +670,17 @@ namespace Infragistics.Win.UltraWinSchedule
 		private System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>> AppointmentLayout()
 		{
 			System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>> layout = new System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>>();
-			VisibleDaysCollection days = this.VisibleDays;
-			System.Collections.Generic.List<Owner> owners = this.ShownOwners();
-			int width = System.Math.Max(1, (this.SlotsRight - DescriptorWidth) / System.Math.Max(1, days.Count * owners.Count));
+			System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<VisibleDay, Owner>> columns = this.Columns();
+			int width = System.Math.Max(1, (this.SlotsRight - DescriptorWidth) / System.Math.Max(1, columns.Count));
 			double slotMinutes = (int)this.timeSlotInterval;
 			double topMinutes = this.TimeSlots.Count == 0 ? 0 : this.SlotStart(this.TopSlotIndex).TotalMinutes;
 			int slotsTop = this.SlotsTop;
-			for (int column = 0; column < days.Count * owners.Count; column++)
+			for (int column = 0; column < columns.Count; column++)
 			{
-				System.DateTime day = days[column / owners.Count].Date;
+				System.DateTime day = columns[column].Key.Date;
 				// The day's slots run over its logical day.
 				System.DateTime dayStart = day.Add(this.TimeSlots.Offset), dayEnd = dayStart.Add(this.TimeSlots.Duration);
-				string key = owners[column % owners.Count].Key;
+				string key = columns[column].Value.Key;
 				System.Collections.Generic.List<Appointment> shown = new System.Collections.Generic.List<Appointment>();
 				foreach (Appointment appointment in this.CalendarInfo.GetShownAppointments(dayStart, dayEnd))
 					if (!appointment.AllDayEvent && (appointment.OwnerKey ?? string.Empty) == key && appointment.StartDateTime < dayEnd && appointment.EndDateTime > dayStart)
@@ -905,12 +907,13 @@ namespace Infragistics.Win.UltraWinSchedule
 		protected override void OnPaint(System.Windows.Forms.PaintEventArgs e)
 		{
 			base.OnPaint(e);
-			VisibleDaysCollection days = this.VisibleDays;
 			System.Collections.Generic.List<Owner> owners = this.ShownOwners();
-			int columns = System.Math.Max(1, days.Count * owners.Count);
 			this.ArrangeSlotScrolling();
 			this.ArrangeGroupScrolling();
-			int width = System.Math.Max(1, (this.SlotsRight - DescriptorWidth) / columns);
+			this.ArrangeColumnScrolling();
+			// The columns in view, each a day's and an owner's, as GroupingStyle groups them.
+			System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<VisibleDay, Owner>> columns = this.Columns();
+			int width = System.Math.Max(1, (this.SlotsRight - DescriptorWidth) / System.Math.Max(1, columns.Count));
 			System.Drawing.Graphics g = e.Graphics;
 			// With the additional time zone shown, each time column is captioned with its zone's label over it.
 			if (this.additionalTimeZoneVisible)
@@ -918,18 +921,24 @@ namespace Infragistics.Win.UltraWinSchedule
 				System.Windows.Forms.TextRenderer.DrawText(g, this.AdditionalTimeZoneLabel, this.Font, new System.Drawing.Rectangle(0, 0, TimeColumnWidth, HeaderHeight), this.ForeColor, System.Windows.Forms.TextFormatFlags.VerticalCenter);
 				System.Windows.Forms.TextRenderer.DrawText(g, this.CurrentTimeZoneLabel, this.Font, new System.Drawing.Rectangle(TimeColumnWidth, 0, TimeColumnWidth, HeaderHeight), this.ForeColor, System.Windows.Forms.TextFormatFlags.VerticalCenter);
 			}
-			for (int column = 0; column < days.Count * owners.Count; column++)
+			this.DrawGroupHeadings(g, columns, width);
+			for (int column = 0; column < columns.Count; column++)
 			{
-				VisibleDay day = days[column / owners.Count];
-				System.Drawing.Rectangle header = new System.Drawing.Rectangle(DescriptorWidth + column * width, 0, width, HeaderHeight);
+				VisibleDay day = columns[column].Key;
+				// Under the group headings a column's heading is their lower row.
+				int captionHeight = Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 20);
+				System.Drawing.Rectangle header = new System.Drawing.Rectangle(DescriptorWidth + column * width, HeaderHeight - captionHeight, width, captionHeight);
 				// A selected day's heading is highlighted; another takes the look's DayHeaderAppearance (its fill and fore colour).
 				Appearance headerLook = day.Selected ? null : this.CalendarLook.DayHeaderAppearance;
 				if (day.Selected)
 					g.FillRectangle(System.Drawing.SystemBrushes.Highlight, header);
 				this.FillWith(g, header, headerLook);
 				string text = day.Date.ToString(string.IsNullOrEmpty(this.DayTextFormat) ? "d" : this.DayTextFormat);
+				// Of several owners, a heading under its group's heading names its date (grouped by owner) or its owner (grouped by date);
+				// without group headings it names both, its group first.
 				if (owners.Count > 1)
-					text += " - " + owners[column % owners.Count];
+					text = this.GroupHeadingsShown ? (this.DatesWithinOwner ? text : columns[column].Value.ToString())
+						: this.DatesWithinOwner ? columns[column].Value + " - " + text : text + " - " + columns[column].Value;
 				// The heading is a heading area holding its caption's text element; the draw filter is asked about it (before and after
 				// the area is drawn) ahead of the caption, which it may change.
 				DayView.HeadingAreaUIElement heading = new DayView.HeadingAreaUIElement(this.UIElement) { Rect = header };
@@ -976,12 +985,12 @@ namespace Infragistics.Win.UltraWinSchedule
 				if (this.additionalTimeZoneVisible)
 					System.Windows.Forms.TextRenderer.DrawText(g, System.DateTime.Today.Add(start).ToUniversalTime().ToShortTimeString(), this.Font, new System.Drawing.Rectangle(0, y, TimeColumnWidth, SlotHeight), this.ForeColor);
 				System.Windows.Forms.TextRenderer.DrawText(g, System.DateTime.Today.Add(start).ToShortTimeString(), this.Font, new System.Drawing.Rectangle(DescriptorWidth - TimeColumnWidth, y, TimeColumnWidth, SlotHeight), this.ForeColor);
-				for (int column = 0; column < days.Count * owners.Count; column++)
+				for (int column = 0; column < columns.Count; column++)
 				{
 					System.Drawing.Rectangle cell = new System.Drawing.Rectangle(DescriptorWidth + column * width, y, width - 1, SlotHeight - 1);
-					System.DateTime time = days[column / owners.Count].Date.Add(start);
+					System.DateTime time = columns[column].Key.Date.Add(start);
 					bool selected = this.selectionAnchor != null && time >= this.selectionStart && time < this.selectionEnd
-						&& (owners[column % owners.Count] == this.ActiveOwner || !owners.Contains(this.ActiveOwner));
+						&& (columns[column].Value == this.ActiveOwner || !owners.Contains(this.ActiveOwner));
 					// The slot's element (in its day's) is offered to the draw filter first; a back colour it sets fills the slot.
 					DayView.TimeSlotUIElement slotElement = new DayView.TimeSlotUIElement(new DayView.DayUIElement(this.UIElement, time), this.TimeSlots[slot]) { Rect = cell };
 					AppearanceData look = new AppearanceData();
@@ -990,11 +999,15 @@ namespace Infragistics.Win.UltraWinSchedule
 					if (selected)
 						g.FillRectangle(System.Drawing.SystemBrushes.Highlight, cell);
 					else
-						using (System.Drawing.SolidBrush brush = new System.Drawing.SolidBrush(look.BackColor.IsEmpty ? this.SlotBackColor(owners[column % owners.Count], time) : look.BackColor))
+						using (System.Drawing.SolidBrush brush = new System.Drawing.SolidBrush(look.BackColor.IsEmpty ? this.SlotBackColor(columns[column].Value, time) : look.BackColor))
 							g.FillRectangle(brush, cell);
 					g.DrawRectangle(System.Drawing.Pens.LightGray, cell);
 				}
 			}
+			// A dark line parts the groups: where the owner changes (grouped by owner) or the date (grouped by date).
+			for (int column = 1; column < columns.Count; column++)
+				if (owners.Count > 1 && !this.SameGroup(columns[column], columns[column - 1]))
+					g.DrawLine(System.Drawing.SystemPens.ControlDarkDark, DescriptorWidth + column * width - 1, 0, DescriptorWidth + column * width - 1, this.ClientSize.Height - this.GroupScrollHeight);
 			// The appointments over the slots (cut off at their edges): a box with the subject, the selected ones framed.
 			g.SetClip(new System.Drawing.Rectangle(DescriptorWidth, this.SlotsTop, this.SlotsRight - DescriptorWidth, this.ClientSize.Height - this.GroupScrollHeight - this.SlotsTop));
 			foreach (System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle> shown in this.AppointmentLayout())

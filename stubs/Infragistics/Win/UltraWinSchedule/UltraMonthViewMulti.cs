@@ -1,7 +1,7 @@
 // Stand-in for the vendor control library (not its code): the multi-month calendar control.
 namespace Infragistics.Win.UltraWinSchedule
 {
-	public class UltraMonthViewMulti : UltraScheduleControlBase
+	public partial class UltraMonthViewMulti : UltraScheduleControlBase
 	{
 		private System.Drawing.Size monthDimensions;
 
@@ -124,12 +124,22 @@ namespace Infragistics.Win.UltraWinSchedule
 			// Under touch metrics a drag (a swipe) sideways scrolls the months; a tap still picks a day.
 			this.panFromX = Infragistics.Win.Touch.UltraTouchProvider.IsTouchEnabled(this) ? e.X : -1;
 			this.panFromMonth = this.FirstMonth;
+			if (this.OnHeaderMouseDown(e))
+				return;
 			MonthViewMulti.DayUIElement day = this.FindElement<MonthViewMulti.DayUIElement>(this.UIElement, e.Location, false);
 			if (manager == null)
 			{
 				// The control selects the clicked day itself (Ctrl adds it to the selection) and makes it the active day;
 				// with extended day selection Shift selects from the day clicked before to it, and a drag to the day under the mouse.
 				if (day == null || !day.Day.EnabledResolved)
+					return;
+				// A calendar combo's drop-down picks the day for the combo and leaves the calendar's selection alone.
+				if (this.PickDays != null)
+				{
+					this.PickDays(day.Day.Date, day.Day.Date);
+					return;
+				}
+				if (this.CalendarInfo.SelectTypeDay == SelectType.None)
 					return;
 				if ((System.Windows.Forms.Control.ModifierKeys & System.Windows.Forms.Keys.Control) == 0)
 					this.CalendarInfo.ClearSelectedDays(null);
@@ -236,7 +246,6 @@ namespace Infragistics.Win.UltraWinSchedule
 				this.ScrollMonths(first, 1 - shown);
 		}
 
-		public bool AllowFocus { get; set; } = true;
 		public UIElementBorderStyle BorderStyle { get; set; }
 		public Appearance ScrollButtonAppearance { get; set; }
 		public Appearance Appearance { get; set; } = new Appearance();
@@ -246,20 +255,11 @@ namespace Infragistics.Win.UltraWinSchedule
 		public UIElementBorderStyle BorderStyleMonthHeader { get; set; }
 		public UIElementBorderStyle BorderStyleMonthPopup { get; set; }
 		public UIElementButtonStyle ButtonStyle { get; set; }
-		public System.Drawing.ContentAlignment CalendarAlign { get; set; } = System.Drawing.ContentAlignment.MiddleCenter;
-		public ResizeMode ResizeMode { get; set; }
 		public TipStyleDay TipStyle { get; set; } = TipStyleDay.Default;
 		public bool AllowMonthPopup { get; set; } = true;
 		public bool AllowMonthSelection { get; set; } = true;
 		public bool AllowWeekSelection { get; set; } = true;
 		public bool OverrideFontSettings { get; set; } = true;
-		public bool PlaceHoldersVisible { get; set; }
-		public bool UseAlternateMonthAppearances { get; set; }
-		public DefaultableBoolean MonthScrollButtonsVisible { get; set; }
-		public System.Drawing.Size MinimumDaySize { get; set; }
-		public System.Drawing.Size MonthPadding { get; set; }
-		public System.Drawing.Size MonthHeaderPadding { get; set; }
-		public MonthHeaderCaptionStyle MonthHeaderCaptionStyle { get; set; } = MonthHeaderCaptionStyle.LongDescription;
 
 		private bool monthHeadersVisible = true;
 		private bool weekNumbersVisible;
@@ -300,13 +300,13 @@ namespace Infragistics.Win.UltraWinSchedule
 			}
 		}
 
-		/// <summary>The size the control needs to show the given number of month columns and rows (each day at its minimum size, 24 by 18 when none is set).</summary>
+		/// <summary>The size the control needs to show the given number of month columns and rows (each day at its minimum size, 24 by 18 when none is set; the month padded by MonthPadding, its header by MonthHeaderPadding).</summary>
 		public System.Drawing.Size GetControlSize(int columns, int rows)
 		{
 			int dayWidth = this.MinimumDaySize.Width > 0 ? this.MinimumDaySize.Width : 24;
 			int dayHeight = this.MinimumDaySize.Height > 0 ? this.MinimumDaySize.Height : 18;
-			int monthWidth = 7 * dayWidth + (this.WeekNumbersVisible ? MonthViewMulti.UltraMonthViewMultiUIElement.WeekNumberWidth : 0) + 2 * this.MonthPadding.Width;
-			int monthHeight = 7 * dayHeight + (this.MonthHeadersVisible ? MonthViewMulti.UltraMonthViewMultiUIElement.HeaderHeight : 0) + 2 * this.MonthPadding.Height;
+			int monthWidth = this.DaysOfWeekShown.Count * dayWidth + (this.WeekNumbersVisible ? MonthViewMulti.UltraMonthViewMultiUIElement.WeekNumberWidth : 0) + 2 * this.MonthPadding.Width;
+			int monthHeight = 7 * dayHeight + (this.MonthHeadersVisible ? this.MonthHeaderHeight : 0) + 2 * this.MonthPadding.Height;
 			System.Drawing.Size border = this.Size - this.ClientSize;
 			return new System.Drawing.Size(columns * monthWidth + border.Width, rows * monthHeight + border.Height);
 		}
@@ -338,11 +338,14 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.FillWith(e.Graphics, this.ClientRectangle, this.Appearance);
 			using (System.Drawing.Font font = AppearancePainting.CreateFont(this.Font, this.Appearance.FontData))
 				this.Paint(e.Graphics, this.UIElement, font ?? this.Font);
+			this.PaintScrollButtons(e.Graphics);
 		}
 
 		/// <summary>Whether the calendar's selected date ranges (its alternate ones where the control uses those) hold the day.</summary>
 		private bool IsSelected(Day day)
 		{
+			if (this.PickedDate != null)
+				return this.PickedDate(day.Date);
 			return System.Linq.Enumerable.Any(this.UseAlternateSelectedDateRanges ? this.CalendarInfo.AlternateSelectedDateRanges : this.CalendarInfo.SelectedDateRanges, range => range.StartDate <= day.Date && day.Date <= range.EndDate);
 		}
 
@@ -350,14 +353,18 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 			element.VerifyChildElements();
 			UltraCalendarLook calendarLook = this.CalendarLook;
-			this.FillWith(g, element.Rect, element is MonthViewMulti.MonthUIElement ? calendarLook.MonthAppearance : element is MonthViewMulti.DayOfWeekHeaderUIElement ? calendarLook.DayOfWeekHeaderAppearance : element is MonthViewMulti.WeekUIElement ? calendarLook.WeekAppearance : null);
+			MonthViewMulti.MonthUIElement monthElement = element as MonthViewMulti.MonthUIElement;
+			bool alternate = monthElement != null && this.IsAlternateMonth(new System.DateTime(monthElement.VisibleMonth.Month.Year.YearNumber, monthElement.VisibleMonth.Month.MonthNumber, 1));
+			if (alternate)
+				this.FillWith(g, element.Rect, calendarLook.MonthAppearance);
+			this.FillWith(g, element.Rect, alternate ? calendarLook.AlternateMonthAppearance : element is MonthViewMulti.MonthUIElement ? calendarLook.MonthAppearance : element is MonthViewMulti.DayOfWeekHeaderUIElement ? calendarLook.DayOfWeekHeaderAppearance : element is MonthViewMulti.WeekUIElement ? calendarLook.WeekAppearance : null);
 			foreach (Infragistics.Win.UIElement child in element.ChildElements)
 			{
 				TextUIElement text = child as TextUIElement;
 				if (text != null)
 				{
 					MonthViewMulti.DayUIElement day = element as MonthViewMulti.DayUIElement;
-					Appearance header = element is MonthViewMulti.MonthUIElement ? calendarLook.MonthHeaderAppearance : element is MonthViewMulti.WeekUIElement ? calendarLook.WeekHeaderAppearance : null;
+					Appearance header = element is MonthViewMulti.MonthUIElement ? (alternate ? calendarLook.AlternateMonthHeaderAppearance : calendarLook.MonthHeaderAppearance) : element is MonthViewMulti.WeekUIElement ? calendarLook.WeekHeaderAppearance : null;
 					this.FillWith(g, text.Rect, header);
 					// A day takes the looks' day appearances, the general first (an alternate month's, the trailing or today's, then a day with activity's and the active day's over them); the last fore colour set draws its number.
 					System.Drawing.Color fore = System.Drawing.Color.Empty;
@@ -366,9 +373,9 @@ namespace Infragistics.Win.UltraWinSchedule
 					if (day != null)
 					{
 						dayAppearances = new System.Collections.Generic.List<AppearanceBase>(calendarLook.DayAppearances(day.Date, day.Day.Week));
-						// A day of an alternate (even) month takes the alternate month's day appearance.
-						if (!day.IsTrailingDay && day.Date.Month % 2 == 0)
-							dayAppearances.Add(calendarLook.AlternateMonthDayAppearance);
+						// A day of an alternate (even) month takes the alternate month's day appearance, a day of another month the month day appearance.
+						if (!day.IsTrailingDay)
+							dayAppearances.Add(this.IsAlternateMonth(day.Date) ? calendarLook.AlternateMonthDayAppearance : calendarLook.MonthDayAppearance);
 						dayAppearances.Add(day.IsTrailingDay ? calendarLook.TrailingDayAppearance : day.Date == System.DateTime.Today ? calendarLook.TodayAppearance : null);
 						if (!day.IsTrailingDay && this.CalendarInfo.HasActivity(day.Date))
 							dayAppearances.Add(calendarLook.DayWithActivityAppearance);

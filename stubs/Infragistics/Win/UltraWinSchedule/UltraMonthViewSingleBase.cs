@@ -74,7 +74,14 @@ namespace Infragistics.Win.UltraWinSchedule
 		private int LineHeight { get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 16); } }
 
 		public UIElementBorderStyle BorderStyle { get; set; }
-		public ActivityDisplayStyleEnum ActivityDisplayStyle { get; set; } = ActivityDisplayStyleEnum.All;
+		private ActivityDisplayStyleEnum activityDisplayStyle = ActivityDisplayStyleEnum.All;
+
+		/// <summary>Which activities the days list: appointments, notes and holidays as its flags say (None: the days stay empty); a change redraws the view.</summary>
+		public ActivityDisplayStyleEnum ActivityDisplayStyle
+		{
+			get { return this.activityDisplayStyle; }
+			set { this.activityDisplayStyle = value; this.Invalidate(); }
+		}
 
 		public void ResetAppearance()
 		{
@@ -337,21 +344,25 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		/// <summary>The activities of the date as they are listed in its cell: holidays, appointments (on each day they cover), then notes;
-		/// in an owner's area, only that owner's appointments and notes.</summary>
+		/// in an owner's area, only that owner's appointments and notes; only the kinds ActivityDisplayStyle shows.</summary>
 		private System.Collections.Generic.List<object> GetActivities(System.DateTime date)
 		{
 			System.Collections.Generic.List<object> activities = new System.Collections.Generic.List<object>();
 			UltraCalendarInfo info = this.CalendarInfo;
 			Owner only = this.areaOwner;
-			foreach (Holiday holiday in info.Holidays)
-				if (holiday.StartDate.Date <= date && date <= holiday.EndDate.Date)
-					activities.Add(holiday);
-			foreach (Appointment appointment in info.GetShownAppointments(date, date.AddDays(1)))
-				if ((appointment.StartDateTime.Date == date || appointment.StartDateTime < date && appointment.EndDateTime > date) && (only == null || appointment.OwnerKey == only.Key))
-					activities.Add(appointment);
-			foreach (Note note in info.Notes)
-				if (note.Date.Date == date && (only == null || note.Owner == only))
-					activities.Add(note);
+			ActivityDisplayStyleEnum shown = this.activityDisplayStyle;
+			if ((shown & ActivityDisplayStyleEnum.Holidays) != 0)
+				foreach (Holiday holiday in info.Holidays)
+					if (holiday.StartDate.Date <= date && date <= holiday.EndDate.Date)
+						activities.Add(holiday);
+			if ((shown & ActivityDisplayStyleEnum.Appointments) != 0)
+				foreach (Appointment appointment in info.GetShownAppointments(date, date.AddDays(1)))
+					if ((appointment.StartDateTime.Date == date || appointment.StartDateTime < date && appointment.EndDateTime > date) && (only == null || appointment.OwnerKey == only.Key))
+						activities.Add(appointment);
+			if ((shown & ActivityDisplayStyleEnum.Notes) != 0)
+				foreach (Note note in info.Notes)
+					if (note.Date.Date == date && (only == null || note.Owner == only))
+						activities.Add(note);
 			return activities;
 		}
 

@@ -1,7 +1,7 @@
 // Stand-in for the vendor control library (not its code): the timeline view schedule control, keeping its intervals and owner settings.
 namespace Infragistics.Win.UltraWinSchedule
 {
-	public class UltraTimelineView : ControlWithActivityBase
+	public partial class UltraTimelineView : ControlWithActivityBase
 	{
 		private readonly DateTimeIntervalsCollection additionalIntervals = new DateTimeIntervalsCollection();
 
@@ -88,7 +88,7 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		private int ColumnPixels
 		{
-			get { return this.ColumnWidth > 0 ? this.ColumnWidth : 35; }
+			get { return this.SizedColumnWidth(this.ColumnWidth > 0 ? this.ColumnWidth : 35); }
 		}
 
 		private int OwnerHeaderWidth
@@ -175,7 +175,7 @@ namespace Infragistics.Win.UltraWinSchedule
 					bars.Add(new System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle>(appointment,
 						new System.Drawing.Rectangle(left, y + 3 + lane * BarHeight, System.Math.Max(6, right - left), BarHeight - 2)));
 				}
-				int height = System.Math.Max(MinRowHeight, laneEnds.Count * BarHeight + 6);
+				int height = this.RowHeight(owner, laneEnds.Count * BarHeight + 6);
 				rows.Add(new System.Collections.Generic.KeyValuePair<Owner, System.Drawing.Rectangle>(owner, new System.Drawing.Rectangle(0, y, this.ClientSize.Width, height)));
 				y += height;
 			}
@@ -306,7 +306,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			System.Drawing.Graphics g = e.Graphics;
 			g.Clear(System.Drawing.Color.White);
 			System.DateTime first = this.FirstTime;
-			int columns = (this.ClientSize.Width - this.OwnerHeaderWidth) / this.ColumnPixels + 1;
+			int columns = this.ColumnsShown;
 			System.DateTime last = first + new System.TimeSpan(this.ColumnSpan.Ticks * columns);
 			System.Collections.Generic.List<DateTimeInterval> bands = new System.Collections.Generic.List<DateTimeInterval>();
 			for (int i = this.AdditionalIntervals.Count - 1; i >= 0; i--)

@@ -11,38 +11,5 @@ namespace Infragistics.Win.UltraWinTabControl
 			this.Right = 0;
 			this.Bottom = 0;
 		}
-
-		/// <summary>Called when a margin changes (the tab control places its page again).</summary>
-		internal System.Action Changed;
-
-		public new int Left
-		{
-			get { return base.Left; }
-			set { base.Left = value; this.OnChanged(); }
-		}
-
-		public new int Top
-		{
-			get { return base.Top; }
-			set { base.Top = value; this.OnChanged(); }
-		}
-
-		public new int Right
-		{
-			get { return base.Right; }
-			set { base.Right = value; this.OnChanged(); }
-		}
-
-		public new int Bottom
-		{
-			get { return base.Bottom; }
-			set { base.Bottom = value; this.OnChanged(); }
-		}
-
-		private void OnChanged()
-		{
-			if (this.Changed != null)
-				this.Changed();
-		}
 	}
 }

@@ -9,7 +9,7 @@ using Infragistics.Win.UltraWinTabs;
 
 namespace Infragistics.Win.UltraWinTabControl
 {
-	public abstract class UltraTabControlBase : UltraControlBase, ISupportInitialize
+	public abstract partial class UltraTabControlBase : UltraControlBase, ISupportInitialize
 	{
 		public System.Drawing.Size ImageSize { get; set; }
 		public System.Drawing.Color BackColorInternal { get; set; }
@@ -361,6 +361,9 @@ namespace Infragistics.Win.UltraWinTabControl
 
 		private void OnHeaderChanged()
 		{
+			// Rows limited by MaxVisibleTabRows show the selected tab's row again.
+			if (this.IsMultiRow && this.MaxVisibleTabRows > 0 && this.selectedTab != null)
+				this.EnsureTabVisible(this.selectedTab);
 			this.ShowSelectedPage();
 			this.PerformLayout();
 			this.Invalidate();
@@ -569,33 +572,48 @@ namespace Infragistics.Win.UltraWinTabControl
 				if (this.ScrollButtons == Infragistics.Win.UltraWinTabs.TabScrollButtons.Always || total > this.ClientSize.Width - buttons.Count * HeaderButtonWidth)
 					buttons.InsertRange(0, this.GetScrollParts());
 			}
-			int buttonsWidth = 0;
-			foreach (HeaderPart part in buttons)
-				buttonsWidth += part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth;
-			int area = Math.Max(0, this.ClientSize.Width - buttonsWidth - (buttonsWidth > 0 ? 2 : 0));
-			int x = 0, y = 0;
-			bool perRow = this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowTabsPerRow && this.TabsPerRow > 0;
-			if (this.IsMultiRow)
-				this.firstTab = 0;
-			else
-				this.firstTab = Math.Max(0, Math.Min(this.firstTab, this.GetLastFirstTab(widths, spacing, area)));
-			for (int i = this.firstTab; i < visible.Count; i++)
+			int buttonsWidth;
+			// Rows of tabs past MaxVisibleTabRows scroll: the previous and next buttons then take their place in the row (and the rows are laid out again).
+			for (;;)
 			{
-				int width = perRow ? Math.Max(1, area / this.TabsPerRow) : widths[i];
-				if (this.IsMultiRow && i > 0 && (perRow ? i % this.TabsPerRow == 0 : x + width > area))
+				buttonsWidth = 0;
+				foreach (HeaderPart part in buttons)
+					buttonsWidth += part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth;
+				int area = Math.Max(0, this.ClientSize.Width - buttonsWidth - (buttonsWidth > 0 ? 2 : 0));
+				int x = 0, y = 0;
+				bool perRow = this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowTabsPerRow && this.TabsPerRow > 0;
+				if (this.IsMultiRow)
+					this.firstTab = 0;
+				else
+					this.firstTab = Math.Max(0, Math.Min(this.firstTab, this.GetLastFirstTab(widths, spacing, area)));
+				for (int i = this.firstTab; i < visible.Count; i++)
 				{
-					x = 0;
-					y += HeaderHeight + this.InterRowSpacing.Value;
+					int width = perRow ? Math.Max(1, area / this.TabsPerRow) : widths[i];
+					if (this.IsMultiRow && i > 0 && (perRow ? i % this.TabsPerRow == 0 : x + width > area))
+					{
+						x = 0;
+						y += HeaderHeight + this.InterRowSpacing.Value;
+					}
+					if (!this.IsMultiRow && (x >= area || this.ShowPartialTabs == DefaultableBoolean.False && x > 0 && x + width > area))
+						break;
+					items.Add(new HeaderItem { Part = HeaderPart.Tab, Tab = visible[i], Bounds = new Rectangle(x, y, this.IsMultiRow ? width : Math.Min(width, area - x), HeaderHeight) });
+					x += width + spacing;
 				}
-				if (!this.IsMultiRow && (x >= area || this.ShowPartialTabs == DefaultableBoolean.False && x > 0 && x + width > area))
-					break;
-				items.Add(new HeaderItem { Part = HeaderPart.Tab, Tab = visible[i], Bounds = new Rectangle(x, y, this.IsMultiRow ? width : Math.Min(width, area - x), HeaderHeight) });
-				x += width + spacing;
+				if (this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Default && this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Hidden && x + HeaderHeight + 2 <= Math.Max(area, this.IsMultiRow ? this.ClientSize.Width : 0))
+					items.Add(new HeaderItem { Part = HeaderPart.New, Bounds = new Rectangle(x + 2, y, HeaderHeight, HeaderHeight) });
+				if (this.IsMultiRow && this.MaxVisibleTabRows > 0 && this.ScrollButtons != Infragistics.Win.UltraWinTabs.TabScrollButtons.None && !buttons.Contains(HeaderPart.Previous)
+					&& items.Select(item => item.Bounds.Y).Distinct().Count() > this.MaxVisibleTabRows)
+				{
+					buttons.InsertRange(0, new HeaderPart[] { HeaderPart.Previous, HeaderPart.Next });
+					items.Clear();
+					continue;
+				}
+				break;
 			}
-			if (this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Default && this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Hidden && x + HeaderHeight + 2 <= Math.Max(area, this.IsMultiRow ? this.ClientSize.Width : 0))
-				items.Add(new HeaderItem { Part = HeaderPart.New, Bounds = new Rectangle(x + 2, y, HeaderHeight, HeaderHeight) });
 			if (this.IsMultiRow && this.MultiRowSelectionStyle != Infragistics.Win.UltraWinTabs.MultiRowSelectionStyle.MaintainRowOrder)
 				this.MoveSelectedRowNextToPage(items);
+			if (this.IsMultiRow && this.MaxVisibleTabRows > 0)
+				this.ShowVisibleRows(items);
 			int buttonX = this.ClientSize.Width - buttonsWidth;
 			foreach (HeaderPart part in buttons)
 			{
@@ -623,6 +641,36 @@ namespace Infragistics.Win.UltraWinTabControl
 				item.Bounds.Y = rows[order.IndexOf(item.Bounds.Y)];
 				items[i] = item;
 			}
+		}
+
+		/// <summary>The first of the rows of tabs shown where MaxVisibleTabRows limits them.</summary>
+		private int firstRow;
+
+		/// <summary>Each tab's row (from the top, before the rows past MaxVisibleTabRows scroll away) as last laid out.</summary>
+		private readonly Dictionary<UltraTab, int> tabRows = new Dictionary<UltraTab, int>();
+
+		/// <summary>Keeps MaxVisibleTabRows rows of tabs from the first row scrolled to, moved up to the top.</summary>
+		private void ShowVisibleRows(System.Collections.Generic.List<HeaderItem> items)
+		{
+			System.Collections.Generic.List<int> rows = items.Select(item => item.Bounds.Y).Distinct().OrderBy(y => y).ToList();
+			this.tabRows.Clear();
+			foreach (HeaderItem item in items)
+				if (item.Tab != null)
+					this.tabRows[item.Tab] = rows.IndexOf(item.Bounds.Y);
+			int first = this.firstRow = Math.Max(0, Math.Min(this.firstRow, rows.Count - this.MaxVisibleTabRows));
+			items.RemoveAll(item => rows.IndexOf(item.Bounds.Y) < first || rows.IndexOf(item.Bounds.Y) >= first + this.MaxVisibleTabRows);
+			for (int i = 0; i < items.Count; i++)
+			{
+				HeaderItem item = items[i];
+				item.Bounds.Y = rows[rows.IndexOf(item.Bounds.Y) - first];
+				items[i] = item;
+			}
+		}
+
+		/// <summary>Scrolls the rows of tabs to the first row given (TabScrolling can cancel; TabScrolled follows).</summary>
+		private void ScrollRows(Infragistics.Win.UltraWinTabs.ScrollType type, int firstRow)
+		{
+			this.ScrollHeader(type, ref this.firstRow, firstRow);
 		}
 
 		/// <summary>The highest first tab of a single row: the one from which the rest of the tabs fit the area.</summary>
@@ -811,7 +859,7 @@ namespace Infragistics.Win.UltraWinTabControl
 						break;
 					default:
 						ControlPaint.DrawButton(e.Graphics, bounds, ButtonState.Normal);
-						DrawScrollGlyph(e.Graphics, bounds, item.Part, this.ForeColor);
+						DrawScrollGlyph(e.Graphics, bounds, item.Part, this.ForeColor, this.IsMultiRow);
 						break;
 				}
 			}
@@ -848,8 +896,8 @@ namespace Infragistics.Win.UltraWinTabControl
 			return new Rectangle(tabBounds.Right - CloseGlyphWidth - 2, tabBounds.Y + (tabBounds.Height - CloseGlyphWidth) / 2 + 2, CloseGlyphWidth - 4, CloseGlyphWidth - 4);
 		}
 
-		/// <summary>A scroll button's arrow: one (next/previous), two (a page) or one against a bar (first/last).</summary>
-		private static void DrawScrollGlyph(Graphics graphics, Rectangle bounds, HeaderPart part, Color color)
+		/// <summary>A scroll button's arrow: one (next/previous), two (a page) or one against a bar (first/last); pointing up and down for rows.</summary>
+		private static void DrawScrollGlyph(Graphics graphics, Rectangle bounds, HeaderPart part, Color color, bool rows)
 		{
 			bool back = part == HeaderPart.First || part == HeaderPart.PreviousPage || part == HeaderPart.Previous;
 			int direction = back ? -1 : 1;
@@ -860,7 +908,10 @@ namespace Infragistics.Win.UltraWinTabControl
 				foreach (int offset in offsets)
 				{
 					int tip = cx + offset + 2 * direction;
-					graphics.FillPolygon(brush, new Point[] { new Point(tip, cy), new Point(tip - 4 * direction, cy - 4), new Point(tip - 4 * direction, cy + 4) });
+					if (rows)
+						graphics.FillPolygon(brush, new Point[] { new Point(cx, cy + 2 * direction), new Point(cx - 4, cy - 2 * direction), new Point(cx + 4, cy - 2 * direction) });
+					else
+						graphics.FillPolygon(brush, new Point[] { new Point(tip, cy), new Point(tip - 4 * direction, cy - 4), new Point(tip - 4 * direction, cy + 4) });
 				}
 				if (part == HeaderPart.First || part == HeaderPart.Last)
 					graphics.FillRectangle(brush, cx + 3 * direction - (back ? 1 : 0), cy - 4, 2, 9);
@@ -888,20 +939,25 @@ namespace Infragistics.Win.UltraWinTabControl
 		/// <summary>Scrolls the single tab row to the first tab given (TabScrolling can cancel; TabScrolled follows).</summary>
 		private void ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType type, int firstTab)
 		{
-			// The row scrolls no further than to the first tab from which the rest fit (the layout keeps it there).
-			int previous = this.firstTab;
-			this.firstTab = Math.Max(0, firstTab);
+			this.ScrollHeader(type, ref this.firstTab, firstTab);
+		}
+
+		/// <summary>Moves the first tab or row shown (first) to the one given; the header layout keeps it where the rest fit.</summary>
+		private void ScrollHeader(Infragistics.Win.UltraWinTabs.ScrollType type, ref int first, int to)
+		{
+			int previous = first;
+			first = Math.Max(0, to);
 			this.LayOutHeader();
-			firstTab = this.firstTab;
-			this.firstTab = previous;
-			if (firstTab == previous)
+			to = first;
+			first = previous;
+			if (to == previous)
 				return;
 			TabScrollingEventArgs scrolling = new TabScrollingEventArgs(type);
 			if (this.TabScrolling != null)
 				this.TabScrolling(this, scrolling);
 			if (scrolling.Cancel)
 				return;
-			this.firstTab = firstTab;
+			first = to;
 			this.ShowSelectedPage();
 			this.Invalidate();
 			if (this.TabScrolled != null)
@@ -912,6 +968,15 @@ namespace Infragistics.Win.UltraWinTabControl
 		private void EnsureTabVisible(UltraTab tab)
 		{
 			int index = this.GetVisibleTabs().IndexOf(tab);
+			if (index >= 0 && this.IsMultiRow && this.MaxVisibleTabRows > 0 && !this.IsNotePage)
+			{
+				// Rows limited by MaxVisibleTabRows scroll to the tab's row.
+				this.LayOutHeader();
+				int row;
+				if (this.tabRows.TryGetValue(tab, out row))
+					this.firstRow = row < this.firstRow ? row : row >= this.firstRow + this.MaxVisibleTabRows ? row - this.MaxVisibleTabRows + 1 : this.firstRow;
+				return;
+			}
 			if (index < 0 || this.IsMultiRow || this.IsNotePage)
 				return;
 			if (index < this.firstTab)
@@ -1074,6 +1139,12 @@ namespace Infragistics.Win.UltraWinTabControl
 					case HeaderPart.PreviousPage:
 						this.ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType.PreviousPage, this.firstTab - page);
 						break;
+					case HeaderPart.Previous when this.IsMultiRow:
+						this.ScrollRows(Infragistics.Win.UltraWinTabs.ScrollType.Previous, this.firstRow - 1);
+						break;
+					case HeaderPart.Next when this.IsMultiRow:
+						this.ScrollRows(Infragistics.Win.UltraWinTabs.ScrollType.Next, this.firstRow + 1);
+						break;
 					case HeaderPart.Previous:
 						this.ScrollTabs(Infragistics.Win.UltraWinTabs.ScrollType.Previous, this.firstTab - 1);
 						break;
@@ -1235,7 +1306,18 @@ namespace Infragistics.Win.UltraWinTabControl
 				this.OnHeaderChanged();
 			}
 		}
-		public int MaxVisibleTabRows { get; set; }
+		private int maxVisibleTabRowsValue;
+
+		/// <summary>The most rows of tabs a multi-row layout shows (0: all); the rest scroll, the selected tab's row in view.</summary>
+		public int MaxVisibleTabRows
+		{
+			get { return this.maxVisibleTabRowsValue; }
+			set
+			{
+				this.maxVisibleTabRowsValue = value;
+				this.OnHeaderChanged();
+			}
+		}
 		private DefaultableInteger interRowSpacingValue;
 
 		/// <summary>The space between the rows of a multi-row layout.</summary>
@@ -1303,7 +1385,7 @@ namespace Infragistics.Win.UltraWinTabControl
 
 		internal KeyActionMappingsBase KeyActionMappings
 		{
-			get { return this.keyActionMappings ?? (this.keyActionMappings = new KeyActionMappingsBase()); }
+			get { return this.keyActionMappings ?? (this.keyActionMappings = new KeyActionMappings()); }
 		}
 
 		/// <summary>The stand-in keeps no control states.</summary>
@@ -1320,12 +1402,6 @@ namespace Infragistics.Win.UltraWinTabControl
 		internal bool InternalSetFocus()
 		{
 			return this.Focus();
-		}
-
-		/// <summary>The stand-in performs no key actions.</summary>
-		public bool PerformAction(UltraTabControlAction action)
-		{
-			return false;
 		}
 
 		/// <summary>No appearances in the stand-in: nothing is resolved.</summary>

@@ -601,7 +601,8 @@ namespace Infragistics.Win.UltraWinTree
 					target = active.Parent;
 					break;
 				case UltraTreeAction.ExpandNode:
-					if (active == null || !active.HasNodes || active.Expanded) return false;
+					// A node with no child nodes yet expands where it shows an expansion box (its children may be added as it expands).
+					if (active == null || active.Expanded || !active.HasNodes && this.GetExpansionBounds(active).IsEmpty) return false;
 					active.Expanded = true;
 					return active.Expanded;
 				case UltraTreeAction.CollapseNode:
@@ -1762,14 +1763,45 @@ namespace Infragistics.Win.UltraWinTree
 
 		protected override bool IsInputKey(Keys keyData)
 		{
-			return keyData == Keys.F2 || base.IsInputKey(keyData);
+			Keys key = keyData & Keys.KeyCode;
+			return keyData == Keys.F2 || (keyData & Keys.Alt) == 0 && (key == Keys.Up || key == Keys.Down || key == Keys.Left || key == Keys.Right) || base.IsInputKey(keyData);
 		}
 
-		/// <summary>F2 edits the active cell, else the active node's label. Ctrl+X and Ctrl+C cut and copy the selected nodes, Ctrl+V pastes under the active node, where AllowCut, AllowCopy and AllowPaste don't forbid it.</summary>
+		/// <summary>The tree's action for a navigation key, as PerformAction does it: Up/Down the previous/next node, Home/End the first/last,
+		/// Left collapses the active node (else goes to its parent), Right expands it (else goes to its first child); null for other keys.</summary>
+		private UltraTreeAction? NavigationAction(Keys key)
+		{
+			UltraTreeNode active = this.activeNode;
+			switch (key)
+			{
+				case Keys.Up: return UltraTreeAction.PrevNode;
+				case Keys.Down: return UltraTreeAction.NextNode;
+				case Keys.Home: return UltraTreeAction.FirstNode;
+				case Keys.End: return UltraTreeAction.LastNode;
+				case Keys.Left: return active != null && active.Expanded && active.HasNodes ? UltraTreeAction.CollapseNode : UltraTreeAction.ParentNode;
+				case Keys.Right: return active != null && active.Expanded && active.HasNodes ? UltraTreeAction.NextNode : UltraTreeAction.ExpandNode;
+				default: return null;
+			}
+		}
+
+		/// <summary>F2 edits the active cell, else the active node's label. Ctrl+X and Ctrl+C cut and copy the selected nodes, Ctrl+V pastes under the active node, where AllowCut, AllowCopy and AllowPaste don't forbid it.
+		/// The arrow keys, Home and End move the active node or expand and collapse it through PerformAction (Shift adds to the selection, Control moves without selecting); the first key activates the first node where none is active.</summary>
 		protected override void OnKeyDown(KeyEventArgs e)
 		{
 			base.OnKeyDown(e);
-			if (e.KeyCode == Keys.F2 && this.activeCell != null && this.activeCell.Node == this.activeNode)
+			UltraTreeAction? action = e.Alt ? null : this.NavigationAction(e.KeyCode);
+			if (action != null && !e.Handled)
+			{
+				if (this.activeNode == null && action != UltraTreeAction.LastNode)
+					action = UltraTreeAction.FirstNode;
+				e.Handled = this.PerformAction(action.Value, e.Shift, e.Control);
+				if (this.activeNode != null)
+				{
+					this.EnsureVisible(this.activeNode);
+					this.Invalidate();
+				}
+			}
+			else if (e.KeyCode == Keys.F2 && this.activeCell != null && this.activeCell.Node == this.activeNode)
 				e.Handled = this.BeginCellEdit(this.activeCell);
 			else if (e.KeyCode == Keys.F2 && this.activeNode != null)
 				e.Handled = this.BeginLabelEdit(this.activeNode);

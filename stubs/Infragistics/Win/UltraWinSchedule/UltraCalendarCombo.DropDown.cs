@@ -1,0 +1,213 @@
+// Stand-in for the vendor control library (not its code): the calendar combo's drop-down, a multi-month view of the combo's calendar
+// laid out by the combo's settings, with the date buttons under it.
+using System;
+using System.Drawing;
+using System.Windows.Forms;
+using Infragistics.Win.UltraWinSchedule.CalendarCombo;
+
+namespace Infragistics.Win.UltraWinSchedule
+{
+	public partial class UltraCalendarCombo
+	{
+		private ToolStripDropDown dropDown;
+		private UltraMonthViewMulti dropDownView;
+		private DateTime pickedFirst, pickedLast;
+
+		/// <summary>Whether the date stays as it is: a pick in the drop-down, the spin buttons and the keys leave it.</summary>
+		public new bool ReadOnly { get; set; }
+
+		/// <summary>Whether the drop-down lines up with the combo's right edge rather than its left.</summary>
+		public bool DropDownAlignRight { get; set; }
+
+		/// <summary>Whether a pick in the drop-down closes it.</summary>
+		public bool AutoCloseUp { get; set; } = true;
+
+		private Size textPadding;
+
+		/// <summary>The space between the combo's edges and its text; a change redraws it.</summary>
+		public Size TextPadding
+		{
+			get { return this.textPadding; }
+			set
+			{
+				this.textPadding = value;
+				this.Invalidate();
+			}
+		}
+
+		private Appearance appearance;
+
+		/// <summary>The combo's look: its font draws the date (and the drop-down's days); a change redraws it.</summary>
+		public Appearance Appearance
+		{
+			get { return this.appearance; }
+			set
+			{
+				if (this.appearance != null)
+					this.appearance.Changed -= this.OnAppearanceChanged;
+				this.appearance = value ?? new Appearance();
+				this.appearance.Changed += this.OnAppearanceChanged;
+				this.Invalidate();
+			}
+		}
+
+		private void OnAppearanceChanged(object sender, EventArgs e)
+		{
+			this.Invalidate();
+		}
+
+		/// <summary>A left press on the drop-down arrow drops the combo's own calendar down (or closes it); other presses go to the picker.</summary>
+		protected override void OnMouseDown(MouseEventArgs e)
+		{
+			if (e.Button == MouseButtons.Left && e.X >= this.ClientSize.Width - SystemInformation.VerticalScrollBarWidth - 2)
+			{
+				if (this.CanFocus)
+					this.Focus();
+				this.ToggleDropDown();
+				return;
+			}
+			base.OnMouseDown(e);
+		}
+
+		/// <summary>A read-only combo takes no typed character.</summary>
+		protected override void OnKeyPress(KeyPressEventArgs e)
+		{
+			if (this.ReadOnly)
+			{
+				e.Handled = true;
+				return;
+			}
+			base.OnKeyPress(e);
+		}
+
+		private void ToggleDropDown()
+		{
+			if (this.dropDown != null && this.dropDown.Visible)
+				this.dropDown.Close();
+			else
+				this.ShowDropDown();
+		}
+
+		/// <summary>The days a pick of the date selects by DateSelectionType: the day, its week or its month.</summary>
+		private void PickedRange(DateTime date, UltraCalendarInfo info, out DateTime first, out DateTime last)
+		{
+			first = last = date.Date;
+			if (this.DateSelectionType == DateSelectionType.Week)
+			{
+				first = info.GetDateForFirstDayOfWeek(date.Date);
+				last = first.AddDays(6);
+			}
+			else if (this.DateSelectionType == DateSelectionType.Month)
+			{
+				first = new DateTime(date.Year, date.Month, 1);
+				last = first.AddMonths(1).AddDays(-1);
+			}
+		}
+
+		/// <summary>Drops down a multi-month view of the combo's calendar (its own where it has none) that follows the combo's settings,
+		/// at the combo's left or right edge, with the date buttons under it.</summary>
+		private void ShowDropDown()
+		{
+			this.OnDropDown(EventArgs.Empty);
+			UltraMonthViewMulti view = new UltraMonthViewMulti();
+			view.CalendarInfo = this.CalendarInfo ?? new UltraCalendarInfo { MinDate = this.MinDate, MaxDate = this.MaxDate };
+			if (this.CalendarLook != null)
+				view.CalendarLook = this.CalendarLook;
+			view.Appearance = this.Appearance;
+			view.BackColor = SystemColors.Window;
+			view.MonthDimensions = this.MonthDimensions.Width > 0 && this.MonthDimensions.Height > 0 ? this.MonthDimensions : new Size(1, 1);
+			view.ResizeMode = ResizeMode.Fixed;
+			view.WeekNumbersVisible = this.WeekNumbersVisible;
+			view.TrailingDaysVisible = this.TrailingDaysVisible;
+			view.PlaceHoldersVisible = this.PlaceHoldersVisible;
+			view.MonthHeadersVisible = this.MonthHeadersVisible;
+			view.MonthScrollButtonsVisible = this.MonthScrollButtonsVisible;
+			view.AllowWeekSelection = this.AllowWeekSelection;
+			view.AllowMonthSelection = this.AllowMonthSelection;
+			view.AllowMonthPopup = this.AllowMonthPopup;
+			view.UseAlternateMonthAppearances = this.UseAlternateMonthAppearances;
+			view.MonthPadding = this.MonthPadding;
+			view.MonthHeaderPadding = this.MonthHeaderPadding;
+			view.MinimumDaySize = this.MinimumDaySize;
+			view.MonthOrientation = this.MonthOrientation;
+			view.MonthHeaderCaptionStyle = this.MonthHeaderCaptionStyle;
+			view.DayOfWeekDisplayStyle = this.DayOfWeekDisplayStyle;
+			view.DayOfWeekCaptionStyle = this.DayOfWeekCaptionStyle;
+			view.DayDisplayStyle = this.DayDisplayStyle;
+			view.AllowFocus = false;
+			// An empty combo shows the month of the date it held last.
+			DateTime shown = base.Value;
+			view.FirstMonth = new DateTime(shown.Year, shown.Month, 1);
+			if (this.isNull)
+				this.pickedFirst = this.pickedLast = DateTime.MinValue;
+			else
+				this.PickedRange(base.Value, view.CalendarInfo, out this.pickedFirst, out this.pickedLast);
+			view.PickedDate = date => date >= this.pickedFirst && date <= this.pickedLast && !this.isNull;
+			view.PickDays = this.PickDays;
+			view.Size = view.GetControlSize(view.MonthDimensions.Width, view.MonthDimensions.Height);
+
+			Panel panel = new Panel { BackColor = SystemColors.Window, Size = view.Size, Font = this.Font };
+			panel.Controls.Add(view);
+			if (this.DateButtonAreaVisible && this.DateButtons.Count > 0)
+			{
+				int height = this.Font.Height + 10, width = view.Width / this.DateButtons.Count;
+				panel.Height += height;
+				for (int i = 0; i < this.DateButtons.Count; i++)
+				{
+					DateButton dateButton = this.DateButtons[i];
+					Button button = new Button { Text = string.IsNullOrEmpty(dateButton.Caption) && dateButton.Type == DateButtonType.Today ? "Today" : dateButton.Caption, Bounds = new Rectangle(i * width, view.Height, width, height), BackColor = SystemColors.Control };
+					button.Click += delegate { this.ClickDateButton(dateButton); };
+					panel.Controls.Add(button);
+				}
+			}
+			this.dropDownView = view;
+			this.dropDown = new ToolStripDropDown { AutoClose = true, Padding = Padding.Empty };
+			ToolStripControlHost host = new ToolStripControlHost(panel) { Margin = Padding.Empty, Padding = Padding.Empty, AutoSize = false, Size = panel.Size };
+			this.dropDown.Items.Add(host);
+			ToolStripDropDown closing = this.dropDown;
+			this.dropDown.Closed += delegate
+			{
+				if (this.dropDown == closing)
+				{
+					this.dropDown = null;
+					this.dropDownView = null;
+				}
+				view.PickDays = null;
+				view.CalendarInfo = null;
+				this.OnCloseUp(EventArgs.Empty);
+			};
+			this.dropDown.Show(this, new Point(this.DropDownAlignRight ? this.Width - panel.Width - 2 : 0, this.Height));
+		}
+
+		/// <summary>A pick in the drop-down (a day, a week's number or a month's header) makes the date the first of the days the
+		/// DateSelectionType selects (none with None); a read-only combo keeps its date. AutoCloseUp closes the drop-down.</summary>
+		private void PickDays(DateTime first, DateTime last)
+		{
+			if (this.ReadOnly || this.DateSelectionType == DateSelectionType.None)
+				return;
+			if (first == last)
+				this.PickedRange(first, this.dropDownView != null ? this.dropDownView.CalendarInfo : new UltraCalendarInfo(), out first, out last);
+			this.pickedFirst = first;
+			this.pickedLast = last;
+			this.Value = first;
+			if (this.AutoCloseUp && this.dropDown != null)
+				this.dropDown.Close();
+			else if (this.dropDownView != null)
+				this.dropDownView.Invalidate();
+		}
+
+		/// <summary>A click on a date button picks its date (today for a Today button), activates or selects that day of the CalendarInfo as its Action says, and closes the drop-down.</summary>
+		private void ClickDateButton(DateButton button)
+		{
+			DateTime date = button.Type == DateButtonType.Today ? DateTime.Today : button.Date.Date;
+			if (this.CalendarInfo != null && button.Action != DateButtonAction.None)
+				this.CalendarInfo.ActivateDay(date);
+			if (this.CalendarInfo != null && button.Action == DateButtonAction.SelectDay)
+				this.CalendarInfo.GetDay(date, true).Selected = true;
+			if (!this.ReadOnly)
+				this.Value = date;
+			if (this.dropDown != null)
+				this.dropDown.Close();
+		}
+	}
+}

@@ -1,0 +1,21 @@
+// Stand-in for the vendor control library (not its code): the tab control's key mappings: Left/Right and Ctrl+PageUp/PageDown
+// (and Ctrl+Shift+Tab/Ctrl+Tab) select the previous and next tab, Home and End the first and last.
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinTabControl
+{
+	public class KeyActionMappings : KeyActionMappingsBase
+	{
+		public override void LoadDefaultMappings()
+		{
+			this.List.Add(new KeyActionMapping(Keys.Left, UltraTabControlAction.SelectPreviousTab, SpecialKeys.Alt | SpecialKeys.Ctrl, 0));
+			this.List.Add(new KeyActionMapping(Keys.Right, UltraTabControlAction.SelectNextTab, SpecialKeys.Alt | SpecialKeys.Ctrl, 0));
+			this.List.Add(new KeyActionMapping(Keys.Home, UltraTabControlAction.SelectFirstTab, SpecialKeys.Alt | SpecialKeys.Ctrl, 0));
+			this.List.Add(new KeyActionMapping(Keys.End, UltraTabControlAction.SelectLastTab, SpecialKeys.Alt | SpecialKeys.Ctrl, 0));
+			this.List.Add(new KeyActionMapping(Keys.PageUp, UltraTabControlAction.SelectPreviousTab, SpecialKeys.Alt, SpecialKeys.Ctrl));
+			this.List.Add(new KeyActionMapping(Keys.PageDown, UltraTabControlAction.SelectNextTab, SpecialKeys.Alt, SpecialKeys.Ctrl));
+			this.List.Add(new KeyActionMapping(Keys.Tab, UltraTabControlAction.SelectPreviousTab, SpecialKeys.Alt, SpecialKeys.Ctrl | SpecialKeys.Shift));
+			this.List.Add(new KeyActionMapping(Keys.Tab, UltraTabControlAction.SelectNextTab, SpecialKeys.Alt | SpecialKeys.Shift, SpecialKeys.Ctrl));
+		}
+	}
+}
