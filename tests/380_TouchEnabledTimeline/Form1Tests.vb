@@ -48,8 +48,9 @@ Public Class Form1Tests
         Dim bounds = CType(GetType(UltraTimelineView).GetMethod("AppointmentBounds", flags).Invoke(view, New Object() {appointment}), Rectangle)
         Assert.False(bounds.IsEmpty)
         Assert.Same(view.CalendarInfo.Owners("Owner4"), view.OwnerFromPoint(New Point(bounds.X + 2, bounds.Y + 2)))
-        ' Drag the bar two 120-pixel columns (of 15 minutes) to the right.
-        Dim a As New Point(bounds.X + 5, bounds.Y + 5), b As New Point(a.X + 240, a.Y)
+        ' Drag the bar two columns (of 15 minutes; ExpandToFit widens them to fill the view) to the right.
+        Dim column = CInt(GetType(UltraTimelineView).GetProperty("ColumnPixels", flags).GetValue(view))
+        Dim a As New Point(bounds.X + 5, bounds.Y + 5), b As New Point(a.X + 2 * column, a.Y)
         GetType(Control).GetMethod("OnMouseDown", flags).Invoke(view, New Object() {New MouseEventArgs(MouseButtons.Left, 1, a.X, a.Y, 0)})
         GetType(Control).GetMethod("OnMouseMove", flags).Invoke(view, New Object() {New MouseEventArgs(MouseButtons.Left, 0, b.X, b.Y, 0)})
         GetType(Control).GetMethod("OnMouseUp", flags).Invoke(view, New Object() {New MouseEventArgs(MouseButtons.Left, 1, b.X, b.Y, 0)})
