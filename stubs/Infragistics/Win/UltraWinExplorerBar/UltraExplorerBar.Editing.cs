@@ -190,17 +190,23 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			return null;
 		}
 
+		/// <summary>The shown group (one listing items, not a container) whose item area is under the point, or null.</summary>
+		private UltraExplorerBarGroup ContentAt(Point point)
+		{
+			foreach (UltraExplorerBarGroup group in this.groups)
+				if (!group.HasContainer && this.GetContentBounds(group).Contains(point))
+					return group;
+			return null;
+		}
+
 		/// <summary>The shown item whose line is under the point, or null.</summary>
 		private UltraExplorerBarItem ItemAt(Point point)
 		{
-			foreach (UltraExplorerBarGroup group in this.groups)
-			{
-				if (group.HasContainer || !this.GetContentBounds(group).Contains(point))
-					continue;
+			UltraExplorerBarGroup group = this.ContentAt(point);
+			if (group != null)
 				for (int i = 0; i < group.Items.Count; i++)
 					if (this.GetItemBounds(group, i).Contains(point))
 						return group.Items[i];
-			}
 			return null;
 		}
 
@@ -272,11 +278,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 				return;
 			}
 			UltraExplorerBarItem over = this.ItemAt(point);
-			UltraExplorerBarGroup group = over != null ? over.Group : this.HeaderAt(point);
-			if (group == null)
-				foreach (UltraExplorerBarGroup shown in this.groups)
-					if (!shown.HasContainer && this.GetContentBounds(shown).Contains(point))
-						group = shown;
+			UltraExplorerBarGroup group = over != null ? over.Group : this.HeaderAt(point) ?? this.ContentAt(point);
 			if (group == null)
 				return;
 			ItemDragStyle style = this.DragStyle(this.pressedItem, (Control.ModifierKeys & Keys.Control) != 0);

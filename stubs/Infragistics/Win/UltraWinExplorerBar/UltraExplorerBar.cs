@@ -263,10 +263,12 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			{
 				UltraExplorerBarItem previous = this.checkedItem;
 				if (previous != null && previous != value)
+				{
 					previous.Checked = false;
-				// ItemCheckStateChanging cancelled the uncheck: the previous item stays the checked one.
-				if (previous != null && previous != value && previous.Checked)
-					return;
+					// ItemCheckStateChanging cancelled the uncheck: the previous item stays the checked one.
+					if (previous.Checked)
+						return;
+				}
 				this.checkedItem = value;
 				if (value != null)
 					value.Checked = true;
@@ -531,40 +533,31 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			// A bar that accepts focus (Default counting as True) takes it on a click.
 			if (this.AcceptsFocus != DefaultableBoolean.False && this.CanFocus)
 				this.Focus();
-			for (int i = 0; i < this.groups.Count; i++)
+			UltraExplorerBarGroup header = this.HeaderAt(e.Location);
+			if (header != null)
 			{
-				if (this.GetHeaderBounds(i).Contains(e.Location))
-				{
-					if (this.IsExplorerBarStyle)
-						this.ToggleExpanded(this.groups[i]);
-					else
-						this.SelectedGroup = this.groups[i];
-					this.OnHeaderPressed(this.groups[i], e);
-					return;
-				}
-			}
-			UltraExplorerBarGroup selected = null;
-			foreach (UltraExplorerBarGroup group in this.groups)
-				if (!group.HasContainer && this.GetContentBounds(group).Contains(e.Location))
-					selected = group;
-			if (selected == null || e.Button != MouseButtons.Left)
+				if (this.IsExplorerBarStyle)
+					this.ToggleExpanded(header);
+				else
+					this.SelectedGroup = header;
+				this.OnHeaderPressed(header, e);
 				return;
-			for (int i = 0; i < selected.Items.Count; i++)
+			}
+			UltraExplorerBarItem item = e.Button == MouseButtons.Left ? this.ItemAt(e.Location) : null;
+			if (item == null)
+				return;
+			UltraExplorerBarGroup group = item.Group;
+			this.OnItemPressed(item, e);
+			// In the toolbox style the clicked item becomes the bar's checked item.
+			if (this.Style == UltraExplorerBarStyle.VisualStudio2005Toolbox)
+				this.CheckedItem = item;
+			// A radio-button item is checked by the click (its group's other items unchecked).
+			if (this.ItemSettings.Style == ItemStyle.RadioButton || item.Settings.Style == ItemStyle.RadioButton)
 			{
-				if (!this.GetItemBounds(selected, i).Contains(e.Location))
-					continue;
-				this.OnItemPressed(selected.Items[i], e);
-				// In the toolbox style the clicked item becomes the bar's checked item.
-				if (this.Style == UltraExplorerBarStyle.VisualStudio2005Toolbox)
-					this.CheckedItem = selected.Items[i];
-				// A radio-button item is checked by the click (its group's other items unchecked).
-				if (this.ItemSettings.Style == ItemStyle.RadioButton || selected.Items[i].Settings.Style == ItemStyle.RadioButton)
-				{
-					foreach (UltraExplorerBarItem other in selected.Items)
-						if (other != selected.Items[i])
-							other.Checked = false;
-					selected.Items[i].Checked = true;
-				}
+				foreach (UltraExplorerBarItem other in group.Items)
+					if (other != item)
+						other.Checked = false;
+				item.Checked = true;
 			}
 		}
 	}

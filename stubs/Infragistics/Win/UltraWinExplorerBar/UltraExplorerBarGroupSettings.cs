@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): the settings of an explorer bar group (a change of its style, expansion indicator or margins tells the bar whose settings they are).
+// Stand-in for the vendor control library (not its code): the settings of an explorer bar group (where they are the bar's own GroupSettings, a change of their style, expansion indicator or margins lays the bar out again).
 namespace Infragistics.Win.UltraWinExplorerBar
 {
 	public class UltraExplorerBarGroupSettings

@@ -244,7 +244,7 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		/// <summary>Draws a preview line (false for any other line): the preview text under the row's cells, in the row's, else the layout's preview appearance.</summary>
-		private bool DrawAutoPreviewLine(Graphics graphics, object line, int y, System.Windows.Forms.TextFormatFlags flags)
+		private bool DrawAutoPreviewLine(Graphics graphics, object line, int y, int height, System.Windows.Forms.TextFormatFlags flags)
 		{
 			AutoPreviewLine preview = line as AutoPreviewLine;
 			if (preview == null)
@@ -252,16 +252,15 @@ namespace Infragistics.Win.UltraWinGrid
 			UltraGridRow row = preview.Row;
 			string text = AutoPreviewText(row);
 			int left = this.RowIndent(row.Band) + this.RowSelectorWidth(row.Band);
-			// A preview wraps onto up to its band's AutoPreviewMaxLines lines (UltraGrid.AutoPreviewLines.cs).
-			int lineCount = this.AutoPreviewLineCount(row);
-			Rectangle bounds = new Rectangle(left, y, Math.Max(0, this.ClientSize.Width - left), lineCount * this.LineHeight);
+			// A preview wraps onto up to its band's AutoPreviewMaxLines lines, its line's height (UltraGrid.AutoPreviewLines.cs).
+			Rectangle bounds = new Rectangle(left, y, Math.Max(0, this.ClientSize.Width - left), height);
 			Appearance own = row.PreviewAppearance, layout = this.displayLayout.Override.RowPreviewAppearance;
 			Color back = !own.BackColor.IsEmpty ? own.BackColor : layout != null ? layout.BackColor : Color.Empty;
 			Color fore = !own.ForeColor.IsEmpty ? own.ForeColor : layout != null && !layout.ForeColor.IsEmpty ? layout.ForeColor : this.ForeColor;
 			if (!back.IsEmpty)
 				using (Brush brush = new SolidBrush(back))
 					graphics.FillRectangle(brush, bounds);
-			System.Windows.Forms.TextRenderer.DrawText(graphics, text, this.Font, Rectangle.Inflate(bounds, -3 - BandIndent, 0), fore, AutoPreviewFlags(flags, lineCount));
+			System.Windows.Forms.TextRenderer.DrawText(graphics, text, this.Font, Rectangle.Inflate(bounds, -3 - BandIndent, 0), fore, AutoPreviewFlags(flags, height / this.lineHeight));
 			this.DrawCreatedElements(graphics, this.CreatedElement(typeof(RowAutoPreviewUIElement), row));
 			return true;
 		}
@@ -283,7 +282,7 @@ namespace Infragistics.Win.UltraWinGrid
 				if (preview != null)
 				{
 					int left = this.RowIndent(row.Band) + selector;
-					RowAutoPreviewUIElement element = new RowAutoPreviewUIElement(gridElement) { PrimaryContext = row, Rect = new Rectangle(left, y, Math.Max(0, this.ClientSize.Width - left), this.AutoPreviewLineCount(row) * this.LineHeight) };
+					RowAutoPreviewUIElement element = new RowAutoPreviewUIElement(gridElement) { PrimaryContext = row, Rect = new Rectangle(left, y, Math.Max(0, this.ClientSize.Width - left), this.lineHeights[i]) };
 					// A creation filter is given the preview element and its text element, to whose children it may add (e.g. a button).
 					if (this.CreationFilter == null || !this.CreationFilter.BeforeCreateChildElements(element))
 					{

@@ -168,7 +168,7 @@ namespace Infragistics.Win.UltraWinGrid
 			UltraGridRow row = lines[index] as UltraGridRow;
 			RowsCollection captionRows = lines[index] as RowsCollection;
 			List<SummaryValue> summaries = lines[index] as List<SummaryValue>;
-			UltraGridBand band = row != null ? row.Band : captionRows != null ? captionRows.Band : summaries[0].ParentRows.Band;
+			UltraGridBand band = row != null ? row.Band : captionRows != null ? captionRows.Band : summaries != null ? summaries[0].ParentRows.Band : ((RowsLine)lines[index]).Rows.Band;
 			int left = this.RowIndent(band);
 			if (space.SeparatorBefore > 0)
 				this.DrawSeparator(graphics, band, new Rectangle(left, y - space.SeparatorBefore, this.RowsAreaWidth - left, space.SeparatorBefore));

@@ -32,10 +32,8 @@ namespace Infragistics.Win.UltraWinGrid
 				return false;
 			UltraGridBand band = line.Rows.Band;
 			int y = this.LineTop(index);
-			LineSpace space = index < this.lineSpaces.Length ? this.lineSpaces[index] : new LineSpace();
 			Rectangle r = this.BandHeaderBounds(band, y);
-			if (space.SeparatorBefore > 0)
-				this.DrawSeparator(graphics, band, new Rectangle(this.RowIndent(band), y - space.SeparatorBefore, this.RowsAreaWidth - this.RowIndent(band), space.SeparatorBefore));
+			this.DrawLineSeparators(graphics, lines, index, y);
 			Appearance appearance = this.BandOverride(band).SummaryFooterCaptionAppearance;
 			if (appearance == null || (appearance.BackColor.IsEmpty && appearance.ForeColor.IsEmpty && appearance.FontData.Bold == DefaultableBoolean.Default))
 				appearance = this.displayLayout.Override.SummaryFooterCaptionAppearance;

@@ -1603,7 +1603,7 @@ namespace Infragistics.Win.UltraWinGrid
 					SummaryValuesCollection.DrawLine(e.Graphics, summaryLine, this.GetCellBounds(summaryLine[0].ParentRows.Band, y), this.Font, flags);
 					continue;
 				}
-				if (this.DrawAutoPreviewLine(e.Graphics, lines[i], y, flags))
+				if (this.DrawAutoPreviewLine(e.Graphics, lines[i], y, this.lineHeights[i], flags))
 					continue;
 				RowsCollection captionRows = lines[i] as RowsCollection;
 				if (IsNextHeaderLine(lines, i))

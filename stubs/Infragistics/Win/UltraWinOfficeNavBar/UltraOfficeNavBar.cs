@@ -333,8 +333,7 @@ namespace Infragistics.Win.UltraWinOfficeNavBar
 				return;
 			}
 			Point pointer = Cursor.Position;
-			int index = this.ShownItems().IndexOf(this.peekItem);
-			if (this.peekForm.Bounds.Contains(pointer) || (index >= 0 && this.RectangleToScreen(this.ItemRect(index, this.ShownItems().Count)).Contains(pointer)))
+			if (this.peekForm.Bounds.Contains(pointer) || this.ItemAt(this.PointToClient(pointer)) == this.peekItem)
 				this.pointerLastOverPeek = Environment.TickCount;
 			else if (Environment.TickCount - this.pointerLastOverPeek >= this.AutoHideDelay)
 				this.ClosePeek();

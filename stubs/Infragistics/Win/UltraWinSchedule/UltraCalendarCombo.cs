@@ -134,7 +134,7 @@ namespace Infragistics.Win.UltraWinSchedule
 				e.Handled = true;
 				return;
 			}
-			if ((e.KeyCode == System.Windows.Forms.Keys.Delete || e.KeyCode == System.Windows.Forms.Keys.Back) && this.AllowNull && !this.ReadOnly)
+			if ((e.KeyCode == System.Windows.Forms.Keys.Delete || e.KeyCode == System.Windows.Forms.Keys.Back) && this.AllowNull)
 			{
 				this.Value = null;
 				e.Handled = true;

@@ -922,12 +922,13 @@ namespace Infragistics.Win.UltraWinSchedule
 				System.Windows.Forms.TextRenderer.DrawText(g, this.CurrentTimeZoneLabel, this.Font, new System.Drawing.Rectangle(TimeColumnWidth, 0, TimeColumnWidth, HeaderHeight), this.ForeColor, System.Windows.Forms.TextFormatFlags.VerticalCenter);
 			}
 			this.DrawGroupHeadings(g, columns, width);
+			// Under the group headings a column's heading is their lower row.
+			bool groupHeadings = this.GroupHeadingsShown;
+			int captionHeight = Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 20), captionTop = HeaderHeight - captionHeight;
 			for (int column = 0; column < columns.Count; column++)
 			{
 				VisibleDay day = columns[column].Key;
-				// Under the group headings a column's heading is their lower row.
-				int captionHeight = Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 20);
-				System.Drawing.Rectangle header = new System.Drawing.Rectangle(DescriptorWidth + column * width, HeaderHeight - captionHeight, width, captionHeight);
+				System.Drawing.Rectangle header = new System.Drawing.Rectangle(DescriptorWidth + column * width, captionTop, width, captionHeight);
 				// A selected day's heading is highlighted; another takes the look's DayHeaderAppearance (its fill and fore colour).
 				Appearance headerLook = day.Selected ? null : this.CalendarLook.DayHeaderAppearance;
 				if (day.Selected)
@@ -937,7 +938,7 @@ namespace Infragistics.Win.UltraWinSchedule
 				// Of several owners, a heading under its group's heading names its date (grouped by owner) or its owner (grouped by date);
 				// without group headings it names both, its group first.
 				if (owners.Count > 1)
-					text = this.GroupHeadingsShown ? (this.DatesWithinOwner ? text : columns[column].Value.ToString())
+					text = groupHeadings ? (this.DatesWithinOwner ? text : columns[column].Value.ToString())
 						: this.DatesWithinOwner ? columns[column].Value + " - " + text : text + " - " + columns[column].Value;
 				// The heading is a heading area holding its caption's text element; the draw filter is asked about it (before and after
 				// the area is drawn) ahead of the caption, which it may change.
