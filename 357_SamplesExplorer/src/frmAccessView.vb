@@ -262,6 +262,8 @@ Public Class frmAccessView
 			' The grid is made visible off-screen so its rows have real heights to measure before
 			' it is placed.
 			.Visible = True
+			' It takes the width it will have under the row first, so that the scroll bars it needs at that width are counted below.
+			.Width = OuterGrid.Width - (OuterGrid.DisplayLayout.Bands(0).GetOrigin(Infragistics.Win.UltraWinGrid.BandOrigin.RowCellArea) + OuterGrid.ActiveColScrollRegion.Left + (OuterGrid.ActiveColScrollRegion.Width - OuterGrid.ActiveColScrollRegion.GetClientWidth(OuterGrid.ActiveRowScrollRegion)))
 
 			'Figure out the height of the expanded row in the outer grid
 			rowHeightExpanded = .GetRow(ChildRow.First).Height * numberOfTravelers

@@ -161,7 +161,10 @@ Public Class Form1Tests
         Try
             form.Show()
             Dim grid = Find(Of DataGridView)(form, "dataGridView1")
-            For Each name In {"UltraOptionSetEditorColumn", "UltraGridComboColumn"}
+            ' The option set shows its item's text too, but is edited by its options (Issue115ProgressOptionSetTests).
+            grid.Rows(0).Cells("UltraOptionSetEditorColumn").Value = 0
+            Assert.Equal("A", grid.Rows(0).Cells("UltraOptionSetEditorColumn").FormattedValue)
+            For Each name In {"UltraGridComboColumn"}
                 Dim cell = grid.Rows(0).Cells(name)
                 cell.Value = 0
                 Assert.Equal("A", cell.FormattedValue)

@@ -19,12 +19,14 @@ Public Class Issue100AlternateMonthTests
         Return count
     End Function
 
-    ' Issue 100: an AlternateMonthDayAppearance gradient colours the days of every second month in the multi-month view too.
+    ' Issue 100: an AlternateMonthDayAppearance gradient colours the days of every second month in the multi-month view too
+    ' (where the view uses alternate months: issue 117 made that off by default, as the library documents it).
     <Fact>
     Public Sub ApplyingAnAlternateMonthDayGradient_DrawsItInTheMultiMonthView()
         Dim form As New frmGradients()
         Try
             form.Show()
+            form.UltraMonthViewMulti1.UseAlternateMonthAppearances = True
             Dim before = GreyPixels(form.UltraMonthViewMulti1)
             form.cboAppearance.Text = "AlternateMonthDayAppearance"
             form.cboBackGradientStyle.SelectedItem = GradientStyle.Vertical

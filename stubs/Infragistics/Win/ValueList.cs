@@ -129,7 +129,7 @@ namespace Infragistics.Win
 				this.owner = null;
 		}
 
-		/// <summary>Opens a plain list of the items below the screen rect: a picked item becomes the selected one and the owner is told (selected item changed, committed); closing tells the owner (OnCloseUp) and gives the keyboard back to the owner's control.</summary>
+		/// <summary>Opens a plain list of the items below the screen rect: a picked item becomes the selected one and the owner is told (selected item changed, committed); closing gives the keyboard back to the owner's control and then tells the owner (OnCloseUp).</summary>
 		bool IValueList.DropDown(System.Drawing.Rectangle rect, int selectedItemIndex, string text)
 		{
 			if (this.dropDown != null)
@@ -152,14 +152,16 @@ namespace Infragistics.Win
 			drop.Closed += (s, e) =>
 			{
 				this.dropDown = null;
+				System.Windows.Forms.Form form = ownerControl == null || ownerControl.IsDisposed ? null : ownerControl.FindForm();
+				if (form != null)
+				{
+					form.Activate();
+					if (ownerControl.CanFocus)
+						ownerControl.Focus();
+				}
+				// Told after it has the keyboard, so that the owner can hand the keyboard on as the list closes.
 				if (this.owner != null)
 					this.owner.OnCloseUp();
-				System.Windows.Forms.Form form = ownerControl == null || ownerControl.IsDisposed ? null : ownerControl.FindForm();
-				if (form == null)
-					return;
-				form.Activate();
-				if (ownerControl.CanFocus)
-					ownerControl.Focus();
 			};
 			this.dropDown = drop;
 			drop.Show(new System.Drawing.Point(rect.Left, rect.Bottom));

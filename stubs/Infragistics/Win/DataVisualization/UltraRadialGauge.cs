@@ -1,13 +1,19 @@
-// Stand-in for the vendor control library (not its code): the radial gauge control, keeping its value and settings.
+// Stand-in for the vendor control library (not its code): the radial gauge control, keeping its value and settings (drawn and dragged in UltraRadialGauge.Needle.cs).
 using System.Drawing;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.DataVisualization
 {
-    public class UltraRadialGauge : Control
+    public partial class UltraRadialGauge : Control
     {
-        /// <summary>The value the needle points at.</summary>
-        public double Value { get; set; }
+        private double value;
+
+        /// <summary>The value the needle points at (a new value shows at once).</summary>
+        public double Value
+        {
+            get { return this.value; }
+            set { this.value = value; this.Invalidate(); }
+        }
 
         /// <summary>Milliseconds the needle takes to move to a new value.</summary>
         public int TransitionDuration { get; set; }
@@ -48,12 +54,13 @@ namespace Infragistics.Win.DataVisualization
         public void ResetNeedleOutline() { this.NeedleOutline = null; }
         public void ResetNeedlePivotBrush() { this.NeedlePivotBrush = null; }
         public void ResetNeedlePivotOutline() { this.NeedlePivotOutline = null; }
-        public double ScaleStartAngle { get; set; }
-        public double ScaleEndAngle { get; set; }
+        /// <summary>The angles (degrees, clockwise from the right) the scale starts and ends at: by default from bottom left round over the top to bottom right.</summary>
+        public double ScaleStartAngle { get; set; } = 135;
+        public double ScaleEndAngle { get; set; } = 45;
         public double ScaleStartExtent { get; set; }
         public double ScaleEndExtent { get; set; }
         public double ScaleOversweep { get; set; }
-        public Infragistics.Portable.Graphics.Media.SweepDirection ScaleSweepDirection { get; set; }
+        public Infragistics.Portable.Graphics.Media.SweepDirection ScaleSweepDirection { get; set; } = Infragistics.Portable.Graphics.Media.SweepDirection.Clockwise;
         public double TickStartExtent { get; set; }
         public double TickEndExtent { get; set; }
         public double MinorTickStartExtent { get; set; }

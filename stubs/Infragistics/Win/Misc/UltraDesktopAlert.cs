@@ -138,6 +138,21 @@ namespace Infragistics.Win.Misc
 				window.Controls.Add(dropDown);
 				captionRight = dropDown.Left - 4;
 			}
+			// The pin button (where the window info asks for it) pins the window or unpins it again: its pin stands upright while pinned.
+			// (The stand-in's windows close only by their buttons or in code, so a pinned window, like any other, stays until closed.)
+			if (showWindowInfo.PinButtonVisible)
+			{
+				bool pinned = false;
+				Label pin = new Label { BorderStyle = BorderStyle.FixedSingle, Bounds = new Rectangle(captionRight - 18, 3, 18, 18), Cursor = Cursors.Hand };
+				pin.Click += (s, e) => { pinned = !pinned; pin.Invalidate(); };
+				pin.Paint += (s, e) =>
+				{
+					e.Graphics.FillEllipse(SystemBrushes.ControlText, pinned ? new Rectangle(5, 2, 6, 6) : new Rectangle(9, 5, 6, 6));
+					e.Graphics.DrawLine(SystemPens.ControlText, pinned ? new Point(8, 8) : new Point(2, 8), pinned ? new Point(8, 14) : new Point(9, 8));
+				};
+				window.Controls.Add(pin);
+				captionRight = pin.Left - 4;
+			}
 			Label caption = this.LinkLabel(window, showWindowInfo.Caption, new Rectangle(x, 4, captionRight - x, 0), () => info, DesktopAlertLinkType.Caption);
 			caption.Font = new Font(window.Font, FontStyle.Bold);
 			caption.Height = Math.Max(18, caption.PreferredHeight);

@@ -3,6 +3,11 @@ namespace Infragistics.Win.UltraDataGridView
 {
 	public class UltraProgressBarEditorColumn : UltraColumnBase
 	{
+		public UltraProgressBarEditorColumn()
+			: base(new ProgressBarCell())
+		{
+		}
+
 		public int Minimum { get; set; }
 		public int Maximum { get; set; }
 	}

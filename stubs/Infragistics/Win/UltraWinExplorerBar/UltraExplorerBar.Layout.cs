@@ -215,7 +215,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			TextRenderer.DrawText(graphics, group.Text, this.Font, text, this.ForeColor, TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
 		}
 
-		/// <summary>The navigation pane's overflow area, a strip below the headers (its quick customize button is drawn from its element).</summary>
+		/// <summary>The navigation pane's overflow area, a strip below the headers, with the buttons of the groups without a header (its quick customize button is drawn from its element).</summary>
 		private void DrawNavigationOverflowArea(Graphics graphics)
 		{
 			Rectangle area = this.NavigationOverflowArea;
@@ -223,6 +223,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 				return;
 			graphics.FillRectangle(SystemBrushes.Control, area);
 			graphics.DrawRectangle(SystemPens.ControlDarkDark, area.X, area.Y, area.Width - 1, area.Height - 1);
+			this.DrawNavigationOverflowButtons(graphics);
 		}
 
 		/// <summary>For the styles with large images, the item's large appearances (its own, its group's item settings', the bar's) come before its small ones.</summary>

@@ -175,8 +175,6 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			get { return this.UseOsThemes != DefaultableBoolean.False; }
 		}
 
-		/// <summary>How many group headers the navigation pane shows at most (kept; the stand-in shows all).</summary>
-		public int NavigationMaxGroupHeaders { get; set; } = -1;
 		/// <summary>When the navigation pane expands or collapses; the stand-in only keeps it.</summary>
 		public NavigationPaneExpansionMode NavigationPaneExpansionMode { get; set; }
 
@@ -382,12 +380,14 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			return new Rectangle(area.X, top, area.Width, this.HeadersHeight(index, index + 1));
 		}
 
-		/// <summary>The height of the headers of the groups from start up to end (a group whose HeaderVisible is False, in its own or the bar's settings, has none).</summary>
+		/// <summary>The height of the headers of the groups from start up to end (a group whose HeaderVisible is False, in its own or the bar's settings, or that the navigation pane shows in its overflow area, has none).</summary>
 		private int HeadersHeight(int start, int end)
 		{
 			int height = 0;
 			for (int i = Math.Max(0, start); i < end; i++)
 			{
+				if (this.IsInNavigationOverflow(i))
+					continue;
 				DefaultableBoolean visible = this.groups[i].Settings.HeaderVisible;
 				if ((visible == DefaultableBoolean.Default ? this.GroupSettings.HeaderVisible : visible) != DefaultableBoolean.False)
 					height += HeaderHeight;
@@ -533,6 +533,8 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			// A bar that accepts focus (Default counting as True) takes it on a click.
 			if (this.AcceptsFocus != DefaultableBoolean.False && this.CanFocus)
 				this.Focus();
+			if (e.Button == MouseButtons.Left && this.OnNavigationOverflowPressed(e.Location))
+				return;
 			UltraExplorerBarGroup header = this.HeaderAt(e.Location);
 			if (header != null)
 			{

@@ -1,6 +1,8 @@
 // Stand-in for the vendor control library (not its code): the settings of an explorer bar group (where they are the bar's own GroupSettings, a change of their style, expansion indicator or margins lays the bar out again).
 namespace Infragistics.Win.UltraWinExplorerBar
 {
+	/// <summary>A property grid opens the settings, a group's own Settings as well as the bar's GroupSettings, so each can be set.</summary>
+	[System.ComponentModel.TypeConverter(typeof(System.ComponentModel.ExpandableObjectConverter))]
 	public class UltraExplorerBarGroupSettings
 	{
 		private readonly GroupAppearances appearancesLarge = new GroupAppearances();

@@ -1,6 +1,8 @@
 // Stand-in for the vendor control library (not its code): the settings of explorer bar items.
 namespace Infragistics.Win.UltraWinExplorerBar
 {
+	/// <summary>A property grid opens the settings, an item's or group's own as well as the bar's ItemSettings, so each can be set.</summary>
+	[System.ComponentModel.TypeConverter(typeof(System.ComponentModel.ExpandableObjectConverter))]
 	public class UltraExplorerBarItemSettings
 	{
 		public ItemStyle Style { get; set; }

@@ -8,13 +8,21 @@ namespace Infragistics.Win.UltraWinGrid
 		public int Left { get { return this.Grid == null ? 0 : this.Grid.HorizontalScrollOffset; } }
 		public int Width { get { return this.Grid == null ? 0 : this.Grid.Width; } }
 		public int Height { get { return this.Grid == null ? 0 : this.Grid.Height; } }
+		/// <summary>The width the region shows cells in: the grid's, less the vertical scroll bar its rows now need.</summary>
 		public int GetClientWidth(RowScrollRegion rowScrollRegion)
 		{
-			return this.Grid == null ? 0 : this.Grid.ClientSize.Width;
+			if (this.Grid == null)
+				return 0;
+			this.Grid.LayOutScrollBars();
+			return this.Grid.RowsAreaWidth;
 		}
+		/// <summary>The height the region shows rows in: the grid's, less the horizontal scroll bar its columns now need.</summary>
 		public int GetClientHeight(RowScrollRegion rowScrollRegion)
 		{
-			return this.Grid == null ? 0 : this.Grid.ClientSize.Height;
+			if (this.Grid == null)
+				return 0;
+			this.Grid.LayOutScrollBars();
+			return this.Grid.RowsAreaHeight;
 		}
 		/// <summary>Scrolls the grid's cells sideways so that the column shows.</summary>
 		public void ScrollColIntoView(UltraGridColumn column)

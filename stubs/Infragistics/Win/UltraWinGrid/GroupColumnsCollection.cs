@@ -1,4 +1,5 @@
-// Stand-in for the vendor control library (not its code): the columns of a group (each keeps its position in the group).
+// Stand-in for the vendor control library (not its code): the columns of a group, each on its level of the group (a band's LevelCount
+// gives it several levels, one above another: UltraGrid.GroupLevels.cs).
 using System.Collections;
 using System.Collections.Generic;
 
@@ -7,6 +8,7 @@ namespace Infragistics.Win.UltraWinGrid
 	public class GroupColumnsCollection : IEnumerable<UltraGridColumn>
 	{
 		private readonly List<UltraGridColumn> columns = new List<UltraGridColumn>();
+		private readonly Dictionary<UltraGridColumn, int> levels = new Dictionary<UltraGridColumn, int>();
 
 		internal GroupColumnsCollection(UltraGridGroup group)
 		{
@@ -15,12 +17,19 @@ namespace Infragistics.Win.UltraWinGrid
 
 		public UltraGridGroup Group { get; private set; }
 
-		/// <summary>Puts the column into the group at the position (its header's visible position).</summary>
-		public void Add(UltraGridColumn column, int visiblePosition)
+		/// <summary>Puts the column into the group on the level (0 the top one).</summary>
+		public void Add(UltraGridColumn column, int level)
 		{
 			this.columns.Remove(column);
 			this.columns.Add(column);
-			column.Header.SetVisiblePosition(visiblePosition);
+			this.levels[column] = level;
+		}
+
+		/// <summary>The level the column is on in the group.</summary>
+		internal int LevelOf(UltraGridColumn column)
+		{
+			int level;
+			return this.levels.TryGetValue(column, out level) ? level : 0;
 		}
 
 		public int Count

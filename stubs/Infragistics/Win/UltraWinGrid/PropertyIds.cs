@@ -16,5 +16,7 @@ namespace Infragistics.Win.UltraWinGrid
 		HeaderCheckBoxVisibility,
 		CheckedListSettings,
 		VisiblePosition,
+		ColumnChooserCaption,
+		ExcludeFromColumnChooser,
 	}
 }

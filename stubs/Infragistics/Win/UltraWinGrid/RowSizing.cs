@@ -6,6 +6,8 @@ namespace Infragistics.Win.UltraWinGrid
 		Default,
 		Fixed,
 		Free,
+		/// <summary>All rows of a band are sized together (the library spells it so).</summary>
+		Sychronized,
 		AutoFixed,
 		AutoFree,
 	}

@@ -54,11 +54,18 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			if (rows.GroupSource == null)
 				return false;
+			// A group's data rows show their band's headers above them unless they show once above the group-by rows (UltraGrid.HeaderPlacement.cs).
+			if (rows.Count > 0 && !rows[0].IsGroupByRow && this.ShowsHeadersAbove(rows))
+				this.AddColumnHeaderLines(rows, lines);
+			int rowEnd = -1;
 			foreach (UltraGridRow row in rows)
 			{
 				if (row.HiddenResolved)
 					continue;
+				if (rowEnd >= 0 && lines.Count > rowEnd)
+					this.RepeatHeaderLines(rows, lines);
 				lines.Add(row);
+				rowEnd = lines.Count;
 				if (row.Expanded)
 					foreach (RowsCollection childRows in row.ChildRowsCollections)
 						this.AddLines(childRows, lines);

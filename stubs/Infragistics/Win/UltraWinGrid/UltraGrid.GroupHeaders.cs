@@ -1,5 +1,6 @@
 // Stand-in for the vendor control library (not its code): the column groups of a band in group layout (the rest of the grid is in
-// UltraGrid.cs). A band whose RowLayoutStyle is GroupLayout shows its columns group by group (the columns in no group first, then
+// UltraGrid.cs). A band whose RowLayoutStyle is GroupLayout, or one not laid out by rows whose groups hold columns (UltraGrid.GroupLevels.cs),
+// shows its columns group by group (the columns in no group first, then
 // each group in the order of the band's Groups, by visible position inside it), and a line of group headers above the column
 // captions, each spanning its group's columns. Where group collapsing is allowed, a group header shows an indicator and a click
 // on the header collapses the group: its columns whose HiddenWhenParentGroupCollapsed is set hide (a group that would show no
@@ -18,6 +19,9 @@ namespace Infragistics.Win.UltraWinGrid
 		internal static UltraGridGroup GroupOf(UltraGridColumn column)
 		{
 			UltraGridBand band = column.Band;
+			// A band that isn't laid out by rows shows the groups that hold its columns (UltraGrid.GroupLevels.cs).
+			if (band != null && UsesGroupColumns(band))
+				return band.Groups.FirstOrDefault(g => g.Columns.Contains(column));
 			if (band == null || band.RowLayoutStyle != RowLayoutStyle.GroupLayout)
 				return null;
 			RowLayoutColumnInfo info = column.RowLayoutColumnInfo;
@@ -50,8 +54,12 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Adds the group header line above a group layout band's captions.</summary>
 		private void AddGroupHeaderLine(RowsCollection rows, List<object> lines)
 		{
-			if (rows.Band.RowLayoutStyle == RowLayoutStyle.GroupLayout && rows.Band.Groups.Count > 0)
-				lines.Add(new GroupHeaderLine(rows));
+			if ((rows.Band.RowLayoutStyle != RowLayoutStyle.GroupLayout && !UsesGroupColumns(rows.Band)) || rows.Band.Groups.Count == 0)
+				return;
+			// Turned captions (GroupHeaderTextOrientation) take as many lines as the highest of them.
+			GroupHeaderLine line = new GroupHeaderLine(rows);
+			for (int count = rows.Band.Groups.Max(g => this.CaptionLines(g.Header, 0, false)); count > 0; count--)
+				lines.Add(line);
 		}
 
 		/// <summary>Each shown group with the span of its shown columns on the line at y.</summary>
@@ -77,11 +85,14 @@ namespace Infragistics.Win.UltraWinGrid
 			GroupHeaderLine line = lines[index] as GroupHeaderLine;
 			if (line == null)
 				return false;
+			if (index > 0 && lines[index - 1] == line)
+				return true;
 			int y = this.LineTop(index);
 			bool collapsing = this.AllowsGroupCollapsing(line.Rows.Band);
 			foreach (KeyValuePair<UltraGridGroup, Rectangle> span in this.GetGroupBounds(line.Rows.Band, y))
 			{
 				Rectangle r = span.Value;
+				r.Height = HeaderLineCount(lines, index) * this.LineHeight;
 				graphics.FillRectangle(SystemBrushes.Control, r);
 				graphics.DrawRectangle(SystemPens.ControlDark, r.X, r.Y, r.Width - 1, r.Height - 1);
 				int textLeft = r.X + 3;
@@ -95,7 +106,11 @@ namespace Infragistics.Win.UltraWinGrid
 						graphics.DrawLine(SystemPens.ControlText, box.Left + 4, box.Top + 2, box.Left + 4, box.Bottom - 2);
 					textLeft = box.Right + 4;
 				}
-				TextRenderer.DrawText(graphics, span.Key.Header.Caption ?? span.Key.Key, this.Font, new Rectangle(textLeft, r.Y, System.Math.Max(0, r.Right - textLeft - 2), r.Height), SystemColors.ControlText, flags);
+				Rectangle text = new Rectangle(textLeft, r.Y, System.Math.Max(0, r.Right - textLeft - 2), r.Height);
+				if (!TextOrientationInfo.Horizontal.Equals(span.Key.Header.TextOrientationResolved))
+					DrawTurnedCaption(graphics, span.Key.Header, this.Font, text, SystemColors.ControlText);
+				else
+					TextRenderer.DrawText(graphics, span.Key.Header.Caption ?? span.Key.Key, this.Font, text, SystemColors.ControlText, flags);
 			}
 			return true;
 		}

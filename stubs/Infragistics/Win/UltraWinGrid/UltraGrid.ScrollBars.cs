@@ -2,6 +2,7 @@
 // While the lines are higher than the grid, a bar at the right scrolls them; the layout's ScrollBarLook sizes it and the
 // horizontal bar (a width or height of 0 is the system's size), and the grid follows a change of those sizes at once.
 using System;
+using System.Linq;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinGrid
@@ -76,14 +77,26 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
+		/// <summary>Shows or hides the scroll bars as the lines now need them (as a paint does), so that the rows area's size holds before the grid is drawn again.</summary>
+		internal void LayOutScrollBars()
+		{
+			System.Collections.Generic.List<object> lines = this.GetLines();
+			this.UpdateVerticalScrollBar(this.LinesHeight);
+			this.linesWidth = 0;
+			foreach (UltraGridBand band in lines.OfType<UltraGridRow>().Select(r => r.Band).Distinct())
+				this.GetCellBounds(band, 0);
+			this.UpdateHorizontalScrollBar();
+			this.UpdateVerticalScrollBar(this.LinesHeight);
+		}
+
 		/// <summary>The height the lines are shown in: the grid's, less the horizontal scroll bar while it shows.</summary>
-		private int RowsAreaHeight
+		internal int RowsAreaHeight
 		{
 			get { return this.ClientSize.Height - (this.hScrollBar != null && this.hScrollBar.Visible ? this.hScrollBar.Height : 0); }
 		}
 
 		/// <summary>The width the lines are shown in: the grid's, less the vertical scroll bar while it shows.</summary>
-		private int RowsAreaWidth
+		internal int RowsAreaWidth
 		{
 			get { return this.ClientSize.Width - (this.vScrollBar != null && this.vScrollBar.Visible ? this.vScrollBar.Width : 0); }
 		}

@@ -32,7 +32,8 @@ namespace Infragistics.Win.UltraWinGrid
 			if (column == null || string.IsNullOrEmpty(prompt) || (this.activeCell != null && this.activeCell.Row == row))
 				return;
 			foreach (KeyValuePair<UltraGridColumn, Rectangle> cell in this.GetCellBounds(row.Band, y).Where(c => c.Key == column && c.Value.Width > 0))
-				TextRenderer.DrawText(graphics, prompt, this.Font, Rectangle.Inflate(new Rectangle(cell.Value.X, y, cell.Value.Width, this.LineHeight), -3, 0), AppearanceFore(this.displayLayout.Override.TemplateAddRowPromptAppearance, SystemColors.GrayText), flags);
+				using (Font font = AppearancePainting.CreateFont(this.Font, this.displayLayout.Override.TemplateAddRowPromptAppearance.FontData))
+					TextRenderer.DrawText(graphics, prompt, font ?? this.Font, Rectangle.Inflate(new Rectangle(cell.Value.X, y, cell.Value.Width, this.LineHeight), -3, 0), AppearanceFore(this.displayLayout.Override.TemplateAddRowPromptAppearance, SystemColors.GrayText), flags);
 		}
 	}
 }

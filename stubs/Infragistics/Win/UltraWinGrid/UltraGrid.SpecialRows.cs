@@ -66,8 +66,10 @@ namespace Infragistics.Win.UltraWinGrid
 						: lines[i] is AutoPreviewLine ? this.AutoPreviewLineCount(((AutoPreviewLine)lines[i]).Row) * this.lineHeight : this.lineHeight;
 				this.spaceTops[i + 1] = this.lineTops[i] + this.lineHeights[i] + this.lineSpaces[i].After;
 			}
-			// The top band's fixed rows on the bottom stay in view there, with the add row and the summaries below them.
+			// The top band's fixed rows on the bottom stay in view there, with the add row and the summaries below them; so do its BottomFixed summaries.
 			this.fixedBottomStart = lines.Count;
+			while (this.fixedBottomStart > 0 && this.IsFixedSummaryLine(lines[this.fixedBottomStart - 1], false))
+				this.fixedBottomStart--;
 			int start = lines.Count;
 			while (start > 0 && (lines[start - 1] == this.rows.AddRow || lines[start - 1] == this.rows.TemplateAddRow || (lines[start - 1] is List<SummaryValue> && ((List<SummaryValue>)lines[start - 1])[0].ParentRows == this.rows)
 				|| (lines[start - 1] is SummaryCaptionLine && ((SummaryCaptionLine)lines[start - 1]).Rows == this.rows)))

@@ -19,6 +19,19 @@ namespace Infragistics.Win.UltraWinGrid
 			lines.AddRange(summaries);
 		}
 
+		/// <summary>Whether the line is a summary line of the top band's rows (or its caption) at the top (or the bottom) that shows a TopFixed
+		/// (BottomFixed) summary: it stays in view above (below) the scrolled rows.</summary>
+		private bool IsFixedSummaryLine(object line, bool top)
+		{
+			List<SummaryValue> values = line as List<SummaryValue>;
+			SummaryCaptionLine caption = line as SummaryCaptionLine;
+			if (caption != null && caption.Top == top && caption.Rows == this.rows)
+				values = this.rows.SummaryValues.GetLines(top).FirstOrDefault();
+			SummaryDisplayAreas area = top ? SummaryDisplayAreas.TopFixed : SummaryDisplayAreas.BottomFixed;
+			return values != null && values.Count > 0 && values[0].ParentRows == this.rows
+				&& values.Any(v => (this.rows.SummaryValues.GetDisplayArea(v.SummarySettings) & area) != 0);
+		}
+
 		private bool ShowsSummaryFooterCaption(UltraGridBand band)
 		{
 			DefaultableBoolean visible = this.BandOverride(band).SummaryFooterCaptionVisible;

@@ -26,6 +26,7 @@ namespace Infragistics.Win.UltraWinGrid
 			this.HookDataErrorTips();
 			this.HookCellDragSelection();
 			this.HookColumnSizing();
+			this.HookRowSizing();
 		}
 
 		public event ErrorEventHandler Error;
@@ -1074,7 +1075,10 @@ namespace Infragistics.Win.UltraWinGrid
 			this.AddCaptionLine(lines);
 			this.AddGroupByBoxLines(lines);
 			this.AddAddNewBoxLines(lines);
+			int top = lines.Count;
 			AddLines(this.rows, lines);
+			// Headers fixed on top go above the rows (UltraGrid.HeaderPlacement.cs).
+			this.AddFixedOnTopHeaders(lines, top);
 			this.LayOutLines(lines);
 			// The top lines stay in view while the rows scroll under them (where they leave room for the rows).
 			this.fixedLineCount = 0;
@@ -1108,14 +1112,16 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The lines GetLines gives while a hover or a mouse press is handled (null: it lays them out).</summary>
 		private List<object> heldLines;
 
-		/// <summary>Whether a top line stays in view: the group-by and add-new boxes, the top band's headers and filter row, an add row fixed on top, its rows fixed on top.</summary>
+		/// <summary>Whether a top line stays in view: the group-by and add-new boxes, the top band's headers and filter row, the headers fixed on top, an add row fixed on top, its rows fixed on top, its TopFixed summaries.</summary>
 		private bool StaysInView(object line)
 		{
-			if (line is GroupByBox || line is AddNewBox || line == this.displayLayout.CaptionAppearance || line == this.rows || line == this.rows.FilterRow)
+			if (line is GroupByBox || line is AddNewBox || line == this.displayLayout.CaptionAppearance || line == this.rows || line == this.rows.FilterRow || this.fixedOnTopLines.Contains(line))
 				return true;
 			if ((line is GroupHeaderLine || line is FilterOperatorLine || line is BandHeaderLine) && ((RowsLine)line).Rows == this.rows)
 				return true;
 			if (line is UltraGridRow && ((UltraGridRow)line).ParentCollection == this.rows && this.IsFixed((UltraGridRow)line) && !this.FixesOnBottom(this.rows.Band))
+				return true;
+			if (this.IsFixedSummaryLine(line, true))
 				return true;
 			return line != null && (line == this.rows.TemplateAddRow || line == this.rows.AddRow) && this.GetAllowAddNew(this.rows.Band) == AllowAddNew.FixedAddRowOnTop;
 		}
@@ -1154,20 +1160,9 @@ namespace Infragistics.Win.UltraWinGrid
 			this.AddBandHeaderLine(rows, lines);
 			if (this.AddCardAreaLines(rows, lines))
 				return;
-			if (rows.Band.ColHeadersVisible)
-			{
-				this.AddGroupHeaderLine(rows, lines);
-				// The headers take the band's ColHeaderLines lines, or more where WrapHeaderText wraps a caption onto more.
-				int headerLines = Math.Max(1, rows.Band.ColHeaderLines);
-				bool wrap = (rows.Band.Override.WrapHeaderText != DefaultableBoolean.Default ? rows.Band.Override.WrapHeaderText : this.displayLayout.Override.WrapHeaderText) == DefaultableBoolean.True;
-				if (wrap || rows.Band.Columns.Cast<UltraGridColumn>().Any(c => !TextOrientationInfo.Horizontal.Equals(c.Header.TextOrientationResolved)))
-					foreach (KeyValuePair<UltraGridColumn, Rectangle> cell in this.GetCellBounds(rows.Band, 0))
-						headerLines = Math.Max(headerLines, this.CaptionLines(cell.Key.Header, cell.Value.Width, wrap));
-				if (this.StacksHeaderCheckBoxes(rows.Band))
-					headerLines = Math.Max(headerLines, 2);
-				for (int headerLine = headerLines; headerLine > 0; headerLine--)
-					lines.Add(rows);
-			}
+			// The column headers show where the band's HeaderPlacement puts them (UltraGrid.HeaderPlacement.cs).
+			if (this.ShowsHeadersAbove(rows))
+				this.AddColumnHeaderLines(rows, lines);
 			if (this.ShowsFilterRow(rows.Band))
 			{
 				this.AddFilterOperatorLine(rows, lines);
@@ -1179,17 +1174,21 @@ namespace Infragistics.Win.UltraWinGrid
 			this.AddSummaryLines(rows, lines, true);
 			List<KeyValuePair<UltraGridColumn, Rectangle>> multiLine = this.AutoSizedMultiLineCells(rows.Band);
 			// Only rows sized to their multiline text are measured one by one; the band's other rows share one height, kept where it isn't a line's.
-			int bandHeight = -1;
+			int bandHeight = -1, rowEnd = -1;
 			foreach (UltraGridRow row in this.RowsInShownOrder(rows))
 			{
 				if (row.HiddenResolved || (addRow && row == rows.AddRow))
 					continue;
+				if (rowEnd >= 0 && lines.Count > rowEnd)
+					this.RepeatHeaderLines(rows, lines);
 				int height = multiLine.Count > 0 || bandHeight < 0 ? this.RowHeight(row, multiLine) : bandHeight;
 				bandHeight = multiLine.Count > 0 ? -1 : height;
+				height = this.SizedRowHeight(row, height);
 				if (height != this.lineHeight)
 					this.rowHeights[row] = height;
 				lines.Add(row);
 				AddAutoPreviewLine(row, lines);
+				rowEnd = lines.Count;
 				if (row.Expanded && (row.IsGroupByRow || this.displayLayout.ViewStyle != ViewStyle.SingleBand))
 					foreach (RowsCollection childRows in row.ChildRowsCollections)
 					{
@@ -1277,7 +1276,8 @@ namespace Infragistics.Win.UltraWinGrid
 					UltraGridRow sample = row.Band.ParentBand == null && this.rows.Count > 0 ? this.rows[0] : null;
 					height = Math.Max(height, sample != null ? container.GetRenderingHeight(sample.Cells[column].Value, sample.Cells[column].Text) : container.RenderingControl.Height);
 				}
-			return height + 2 * (this.CellSpacingOf(row.Band) + this.CellPaddingOf(row.Band));
+			// A row of a band of several levels takes a line's height for each.
+			return (height + 2 * (this.CellSpacingOf(row.Band) + this.CellPaddingOf(row.Band))) * this.LevelCountOf(row.Band);
 		}
 
 		/// <summary>The font of the band's, else the layout's cell appearance's font data (null: the grid's font).</summary>
@@ -1376,7 +1376,8 @@ namespace Infragistics.Win.UltraWinGrid
 						bounds[i] = new KeyValuePair<UltraGridColumn, Rectangle>(columns[i], new Rectangle(Math.Min(r.X, this.RowsAreaWidth - fixedRight), y, Math.Max(0, this.RowsAreaWidth - fixedRight - Math.Min(r.X, this.RowsAreaWidth - fixedRight)), r.Height));
 				}
 			}
-			return bounds;
+			// A band of several levels shares each group's width among the columns of each level (UltraGrid.GroupLevels.cs).
+			return this.SpreadGroupLevels(band, bounds);
 		}
 
 		/// <summary>The band's cell select type, else the layout's.</summary>
@@ -1454,7 +1455,7 @@ namespace Infragistics.Win.UltraWinGrid
 				if (captionRows == null || IsNextHeaderLine(lines, i))
 					continue;
 				foreach (KeyValuePair<UltraGridColumn, Rectangle> bounds in this.GetCellBounds(captionRows.Band, this.LineTop(i)))
-					headers.Add(new KeyValuePair<HeaderBase, Rectangle>(bounds.Key.Header, new Rectangle(bounds.Value.X, bounds.Value.Y, bounds.Value.Width, this.LineHeight * HeaderLineCount(lines, i))));
+					headers.Add(new KeyValuePair<HeaderBase, Rectangle>(bounds.Key.Header, this.AtLevel(bounds.Key, new Rectangle(bounds.Value.X, bounds.Value.Y, bounds.Value.Width, this.LineHeight * HeaderLineCount(lines, i)))));
 			}
 			return headers;
 		}
@@ -1477,7 +1478,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private List<KeyValuePair<UltraGridColumn, Rectangle>> GetRowCellBounds(List<object> lines, int index, UltraGridBand band)
 		{
 			int height = HeaderLineCount(lines, index) * this.lineHeights[index];
-			return this.GetCellBounds(band, this.LineTop(index)).Select(c => new KeyValuePair<UltraGridColumn, Rectangle>(c.Key, new Rectangle(c.Value.X, c.Value.Y, c.Value.Width, height))).ToList();
+			return this.GetCellBounds(band, this.LineTop(index)).Select(c => new KeyValuePair<UltraGridColumn, Rectangle>(c.Key, this.AtLevel(c.Key, new Rectangle(c.Value.X, c.Value.Y, c.Value.Width, height)))).ToList();
 		}
 
 		/// <summary>How many lines the headers or the row starting at the line take.</summary>
@@ -1646,6 +1647,7 @@ namespace Infragistics.Win.UltraWinGrid
 				{
 					Rectangle cellBounds = bounds.Value;
 					cellBounds.Height = headerLines * this.lineHeights[i];
+					cellBounds = this.AtLevel(bounds.Key, cellBounds);
 					// A row's cells stand their CellSpacing apart, each in its own border.
 					int spacing = captionRows == null ? this.CellSpacingOf(band) : 0;
 					cellBounds.Inflate(-spacing, -spacing);
@@ -2001,6 +2003,12 @@ namespace Infragistics.Win.UltraWinGrid
 				this.Invalidate();
 				return;
 			}
+			// A left press on a sizable row's bottom edge sizes the row (UltraGrid.RowSizing.cs).
+			if (e.Button == MouseButtons.Left && this.OnRowSizingMouseDown(e.Location))
+			{
+				base.OnMouseDown(e);
+				return;
+			}
 			if (e.Button == MouseButtons.Left && (this.OnFixedRowButtonMouseDown(e.Location) || this.OnRowSelectorTemplateMouseDown(e.Location) || this.OnRowSelectorHeaderMouseDown(e.Location) || this.OnRowSelectorMouseDown(e.Location)))
 			{
 				base.OnMouseDown(e);
@@ -2099,9 +2107,11 @@ namespace Infragistics.Win.UltraWinGrid
 				if ((clickAction == CellClickAction.Default || clickAction == CellClickAction.Edit || clickAction == CellClickAction.EditAndSelectText) && this.OpensRowEditTemplate(cell.Row, RowEditTemplateUIType.OnEnterEditMode))
 					cell.Row.ShowEditTemplate();
 				else if ((IsFilterRow(cell.Row) || clickAction == CellClickAction.Default || clickAction == CellClickAction.Edit || clickAction == CellClickAction.EditAndSelectText)
-					&& this.BeginCellEdit(cell, null) && this.editControl is ComboBox && this.editAutoSuggest == null)
+					&& this.BeginCellEdit(cell, null) && this.editControl is ComboBox && this.editAutoSuggest == null
+					&& (((ComboBox)this.editControl).DropDownStyle == ComboBoxStyle.DropDownList || e.X >= this.editControl.Right - SystemInformation.VerticalScrollBarWidth))
 				{
-					// A drop-down's list drops down as the grid of its rows.
+					// The list drops down from a press on the cell's button, or anywhere on a cell that takes no typed text (a press on the
+					// text of one that does edits it; Alt+Down or F4 drops the list). A drop-down's list drops down as the grid of its rows.
 					if (this.editControl is UltraDropDown.CellList)
 						((UltraDropDown.CellList)this.editControl).ShowList();
 					else
@@ -2198,7 +2208,7 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.editControl == null ? null : this.editControl.Text; }
 		}
 
-		/// <summary>The template add row shows the band's (else the layout's) prompt in its prompt appearance's colour, across the row where no SpecialRowPromptField column shows it, while none of its cells is active.</summary>
+		/// <summary>The template add row shows the band's (else the layout's) prompt in its prompt appearance's colour and font, across the row where no SpecialRowPromptField column shows it, while none of its cells is active.</summary>
 		private bool DrawTemplateAddRowPrompt(Graphics graphics, UltraGridRow row, int y, TextFormatFlags flags)
 		{
 			string prompt = this.TemplateAddRowPromptText(row.Band);
@@ -2206,7 +2216,8 @@ namespace Infragistics.Win.UltraWinGrid
 			if (string.IsNullOrEmpty(prompt) || (this.activeCell != null && this.activeCell.Row == row) || this.SpecialRowPromptColumn(row.Band) != null)
 				return false;
 			Rectangle bounds = new Rectangle(this.RowIndent(row.Band) + 3, y, this.ClientSize.Width - this.RowIndent(row.Band) - 6, this.LineHeight);
-			TextRenderer.DrawText(graphics, prompt, this.Font, bounds, AppearanceFore(this.displayLayout.Override.TemplateAddRowPromptAppearance, SystemColors.GrayText), flags);
+			using (Font font = AppearancePainting.CreateFont(this.Font, this.displayLayout.Override.TemplateAddRowPromptAppearance.FontData))
+				TextRenderer.DrawText(graphics, prompt, font ?? this.Font, bounds, AppearanceFore(this.displayLayout.Override.TemplateAddRowPromptAppearance, SystemColors.GrayText), flags);
 			return true;
 		}
 

@@ -169,7 +169,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private bool autoPreviewEnabled;
 		public string AutoPreviewField { get; set; }
 
-		/// <summary>The band's setting, else the layout's; OncePerRowIsland when neither sets one.</summary>
+		/// <summary>The band's setting, else the layout's; RepeatOnBreak when neither sets one.</summary>
 		public HeaderPlacement HeaderPlacementResolved
 		{
 			get
@@ -178,7 +178,7 @@ namespace Infragistics.Win.UltraWinGrid
 					return this.Override.HeaderPlacement;
 				if (this.Layout != null && this.Layout.Override.HeaderPlacement != HeaderPlacement.Default)
 					return this.Layout.Override.HeaderPlacement;
-				return HeaderPlacement.OncePerRowIsland;
+				return HeaderPlacement.RepeatOnBreak;
 			}
 		}
 

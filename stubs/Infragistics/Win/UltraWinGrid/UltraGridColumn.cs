@@ -333,8 +333,18 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 			return value.ToString();
 		}
-		public ExcludeFromColumnChooser ExcludeFromColumnChooser { get; set; }
-		public string ColumnChooserCaption { get; set; }
+		/// <summary>A change tells the grid's PropertyChanged listeners (a column chooser of the grid lists its columns again).</summary>
+		public ExcludeFromColumnChooser ExcludeFromColumnChooser { get { return this.excludeFromColumnChooser; } set { this.excludeFromColumnChooser = value; this.NotifyChanged(PropertyIds.ExcludeFromColumnChooser); } }
+		private ExcludeFromColumnChooser excludeFromColumnChooser;
+		public string ColumnChooserCaption { get { return this.columnChooserCaption; } set { this.columnChooserCaption = value; this.NotifyChanged(PropertyIds.ColumnChooserCaption); } }
+		private string columnChooserCaption;
+
+		private void NotifyChanged(PropertyIds id)
+		{
+			UltraGrid grid = this.Band == null || this.Band.Layout == null ? null : this.Band.Layout.Grid;
+			if (grid != null)
+				grid.OnPropertyChanged(new Infragistics.Shared.PropChangeInfo(this, id));
+		}
 		/// <summary>
 		/// Checks or unchecks the column's cells in the rows (null: in all the grid's rows of the column's band), as its header check box
 		/// does: a check box column takes true or false, through the editor's data filter (owner side of a check state) when it has one;

@@ -11,7 +11,7 @@ namespace Infragistics.Win.UltraWinGrid
 	/// A checked list of the columns of the current band of the source grid (the first band when none is set): checked shows
 	/// the column, unchecked hides it. Columns excluded from the chooser are left out; a column's chooser caption is shown when
 	/// it has one. Style HiddenColumnsOnly lists only the hidden columns (the default style lists them all). The list fills again when the source grid lays out
-	/// its bound columns, and a check redraws the grid at once.
+	/// its bound columns or a column's chooser caption or exclusion changes, and a check redraws the grid at once.
 	/// </summary>
 	public class UltraGridColumnChooser : System.Windows.Forms.UserControl, ISupportInitialize
 	{
@@ -44,12 +44,25 @@ namespace Infragistics.Win.UltraWinGrid
 			set
 			{
 				if (this.sourceGrid != null)
+				{
 					this.sourceGrid.InitializeLayout -= this.OnSourceInitializeLayout;
+					this.sourceGrid.PropertyChanged -= this.OnSourcePropertyChanged;
+				}
 				this.sourceGrid = value;
 				if (value != null)
+				{
 					value.InitializeLayout += this.OnSourceInitializeLayout;
+					value.PropertyChanged += this.OnSourcePropertyChanged;
+				}
 				this.Fill();
 			}
+		}
+
+		/// <summary>A column's chooser caption or exclusion changed: the list fills again.</summary>
+		private void OnSourcePropertyChanged(object sender, Infragistics.Win.PropertyChangedEventArgs e)
+		{
+			if (e.ChangeInfo.FindPropId(PropertyIds.ColumnChooserCaption) != null || e.ChangeInfo.FindPropId(PropertyIds.ExcludeFromColumnChooser) != null)
+				this.Fill();
 		}
 
 		/// <summary>The source grid's columns are bound: the list fills once the layout's other handlers have set them up.</summary>

@@ -62,7 +62,8 @@ namespace Infragistics.Win.UltraWinGrid
 		private FixedHeaderIndicator fixedHeaderIndicator;
 		public TextOrientationInfo ColumnHeaderTextOrientation { get { return this.columnHeaderTextOrientation; } set { this.columnHeaderTextOrientation = value; this.Repaint(); } }
 		private TextOrientationInfo columnHeaderTextOrientation;
-		public TextOrientationInfo GroupHeaderTextOrientation { get; set; }
+		public TextOrientationInfo GroupHeaderTextOrientation { get { return this.groupHeaderTextOrientation; } set { this.groupHeaderTextOrientation = value; this.Repaint(); } }
+		private TextOrientationInfo groupHeaderTextOrientation;
 		public string NullText { get; set; }
 		public RowFilterAction RowFilterAction { get { return this.rowFilterAction; } set { this.rowFilterAction = value; this.Repaint(); } }
 		private RowFilterAction rowFilterAction;
@@ -109,9 +110,10 @@ namespace Infragistics.Win.UltraWinGrid
 			this.SelectedCellAppearance = new Appearance();
 			this.NoVisibleRowsMessageAppearance = new Appearance();
 			this.NoRowsInDataSourceMessageAppearance = new Appearance();
+			this.TemplateAddRowPromptAppearance = new Appearance();
 		}
 
-		/// <summary>The row, cell, header, selected and empty message appearances draw the grid again as their colours change (as a property grid sets them).</summary>
+		/// <summary>The row, cell, header, selected, add-row prompt and empty message appearances draw the grid again as their colours change (as a property grid sets them).</summary>
 		private Appearance Watched(Appearance appearance)
 		{
 			if (appearance != null)
@@ -207,7 +209,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public TipStyle TipStyleCell { get; set; }
 		public RowSizing RowSizing { get; set; }
 		public int RowSizingAutoMaxLines { get; set; }
-		public HeaderPlacement HeaderPlacement { get; set; }
+		public HeaderPlacement HeaderPlacement { get { return this.headerPlacement; } set { this.headerPlacement = value; this.Repaint(); } }
+		private HeaderPlacement headerPlacement;
 		public AllowColSizing AllowColSizing { get; set; }
 		public AllowColMoving AllowColMoving { get; set; }
 		public SupportDataErrorInfo SupportDataErrorInfo { get { return this.supportDataErrorInfo; } set { this.supportDataErrorInfo = value; this.Repaint(); } }
@@ -262,7 +265,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public Appearance SummaryFooterAppearance { get; set; } = new Appearance();
 		public Appearance DataErrorRowAppearance { get; set; } = new Appearance();
 		public Appearance DataErrorRowSelectorAppearance { get; set; } = new Appearance();
-		public Appearance TemplateAddRowPromptAppearance { get; set; } = new Appearance();
+		public Appearance TemplateAddRowPromptAppearance { get { return this.templateAddRowPromptAppearance; } set { this.templateAddRowPromptAppearance = this.Watched(value); } }
+		private Appearance templateAddRowPromptAppearance;
 		public Appearance SpecialRowSeparatorAppearance { get; set; } = new Appearance();
 		public Appearance NoVisibleRowsMessageAppearance { get { return this.noVisibleRowsMessageAppearance; } set { this.noVisibleRowsMessageAppearance = this.Watched(value); } }
 		private Appearance noVisibleRowsMessageAppearance;
@@ -275,7 +279,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public UIElementBorderStyle BorderStyleSummaryFooter { get; set; }
 		public UIElementBorderStyle BorderStyleSpecialRowSeparator { get { return this.borderStyleSpecialRowSeparator; } set { this.borderStyleSpecialRowSeparator = value; this.Repaint(); } }
 		private UIElementBorderStyle borderStyleSpecialRowSeparator;
-		public string TemplateAddRowPrompt { get; set; }
+		public string TemplateAddRowPrompt { get { return this.templateAddRowPrompt; } set { this.templateAddRowPrompt = value; this.Repaint(); } }
+		private string templateAddRowPrompt;
 		public int TemplateAddRowSpacingAfter { get { return this.templateAddRowSpacingAfter; } set { this.templateAddRowSpacingAfter = value; this.Repaint(); } }
 		private int templateAddRowSpacingAfter;
 		public int TemplateAddRowSpacingBefore { get { return this.templateAddRowSpacingBefore; } set { this.templateAddRowSpacingBefore = value; this.Repaint(); } }

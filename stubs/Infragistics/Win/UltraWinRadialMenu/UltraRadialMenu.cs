@@ -44,6 +44,8 @@ namespace Infragistics.Win.UltraWinRadialMenu
 				return;
 			}
 			this.Expanded = !this.Expanded;
+			if (!this.Expanded)
+				this.ReturnKeyboard();
 			this.FireEvent(RadialMenuEventIds.CenterButtonClick, new CenterButtonClickEventArgs(this.Expanded ? CenterButtonClickAction.MenuExpanded : CenterButtonClickAction.Collapse));
 		}
 
@@ -350,11 +352,26 @@ namespace Infragistics.Win.UltraWinRadialMenu
 				list.DropDown();
 		}
 
+		/// <summary>Returns to the level before; leaving a list tool's level (its list closed) gives the keyboard back.</summary>
 		internal void NavigateBack()
 		{
+			bool list = this.centerTool is RadialMenuListTool;
 			if (this.navigation.Count > 0)
 				this.centerTool = this.navigation.Pop();
 			this.Invalidate();
+			if (list)
+				this.ReturnKeyboard();
+		}
+
+		/// <summary>The control that had the keyboard before the menu's control took it (the menu's view notes it as the pointer comes over the menu), or null.</summary>
+		internal Control KeyboardOwner { get; set; }
+
+		/// <summary>As the menu (or a list of it) closes, the keyboard goes back from the menu's control to the control that had it before.</summary>
+		internal void ReturnKeyboard()
+		{
+			Control owner = this.KeyboardOwner;
+			if (this.radialMenuForm != null && this.radialMenuForm.ContainsFocus && owner != null && !owner.IsDisposed && owner.CanFocus)
+				owner.Focus();
 		}
 
 		/// <summary>Raises the event the id names.</summary>

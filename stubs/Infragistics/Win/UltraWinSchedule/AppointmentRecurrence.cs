@@ -164,7 +164,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		private readonly System.Collections.Generic.Dictionary<System.DateTime, Appointment> occurrences = new System.Collections.Generic.Dictionary<System.DateTime, Appointment>();
 
 		/// <summary>The occurrences of the root appointment from start to end: one appointment a date, kept (so a selected or edited one
-		/// stays itself), at the root's time and for its duration (so they follow the root's times), with the root's subject, a changed one
+		/// stays itself), at the root's time and for its duration (so they follow the root's times), with the root's subject and reminder, a changed one
 		/// where it now lies; an occurrence removed from the series is left out.</summary>
 		internal System.Collections.Generic.List<Appointment> GetOccurrences(Appointment root, System.DateTime start, System.DateTime end)
 		{
@@ -186,6 +186,13 @@ namespace Infragistics.Win.UltraWinSchedule
 					occurrence.EndDateTime = date + time + duration;
 					occurrence.Subject = root.Subject;
 					occurrence.Description = root.Description;
+					// Each occurrence reminds on its own, as the series' reminder says.
+					if (root.HasReminder)
+					{
+						occurrence.Reminder.DisplayInterval = root.Reminder.DisplayInterval;
+						occurrence.Reminder.DisplayIntervalUnits = root.Reminder.DisplayIntervalUnits;
+						occurrence.Reminder.Enabled = root.Reminder.Enabled;
+					}
 				}
 				if (occurrence.StartDateTime < end && occurrence.EndDateTime > start && !occurrence.IsRemoved)
 					list.Add(occurrence);

@@ -122,6 +122,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			view.PlaceHoldersVisible = this.PlaceHoldersVisible;
 			view.MonthHeadersVisible = this.MonthHeadersVisible;
 			view.MonthScrollButtonsVisible = this.MonthScrollButtonsVisible;
+			view.YearScrollButtonsVisible = this.YearScrollButtonsVisible;
 			view.AllowWeekSelection = this.AllowWeekSelection;
 			view.AllowMonthSelection = this.AllowMonthSelection;
 			view.AllowMonthPopup = this.AllowMonthPopup;

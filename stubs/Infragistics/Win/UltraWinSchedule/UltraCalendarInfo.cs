@@ -183,7 +183,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		/// <summary>Raises BeforeDisplayReminderDialog for each appointment (of the calendar, or given the calendar) whose enabled
-		/// reminder is due now and was not raised yet (the stand-in shows no reminder dialog of its own). The calendar checks so
+		/// reminder is due now and was not raised yet (a series reminds by its occurrences; the stand-in shows no reminder dialog of its own). The calendar checks so
 		/// every second while it has appointments.</summary>
 		public void CheckAppointmentReminders()
 		{
@@ -192,7 +192,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			all.AddRange(this.watchedAlone);
 			foreach (Appointment appointment in all)
 			{
-				if (!appointment.HasReminder || appointment.Reminder.Shown || !appointment.Reminder.IsDue(appointment.StartDateTime, now))
+				if (!appointment.HasReminder || appointment.Reminder.Shown || appointment.IsRecurringAppointmentRoot || !appointment.Reminder.IsDue(appointment.StartDateTime, now))
 					continue;
 				appointment.Reminder.Shown = true;
 				if (this.BeforeDisplayReminderDialog != null)
@@ -549,11 +549,31 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		private System.TimeSpan logicalDayOffset, logicalDayDuration = System.TimeSpan.FromDays(1);
 
-		/// <summary>When the calendar's day begins, measured from midnight (negative: on the day before); the views show the new day.</summary>
-		public System.TimeSpan LogicalDayOffset { get { return this.logicalDayOffset; } set { this.logicalDayOffset = value; this.OnViewChanged(); } }
+		/// <summary>When the calendar's day begins, measured from midnight (negative: on the day before), less than a day either way; the views show the new day.</summary>
+		public System.TimeSpan LogicalDayOffset
+		{
+			get { return this.logicalDayOffset; }
+			set
+			{
+				if (value.Duration() >= System.TimeSpan.FromDays(1))
+					throw new System.ArgumentOutOfRangeException("value", value, "The LogicalDayOffset must be less than 24 hours either way.");
+				this.logicalDayOffset = value;
+				this.OnViewChanged();
+			}
+		}
 
-		/// <summary>How long the calendar's day lasts; the views show the new day.</summary>
-		public System.TimeSpan LogicalDayDuration { get { return this.logicalDayDuration; } set { this.logicalDayDuration = value; this.OnViewChanged(); } }
+		/// <summary>How long the calendar's day lasts, at most 24 hours; the views show the new day.</summary>
+		public System.TimeSpan LogicalDayDuration
+		{
+			get { return this.logicalDayDuration; }
+			set
+			{
+				if (value > System.TimeSpan.FromDays(1))
+					throw new System.ArgumentOutOfRangeException("value", value, "The LogicalDayDuration cannot be more than 24 hours.");
+				this.logicalDayDuration = value;
+				this.OnViewChanged();
+			}
+		}
 
 		public UltraCalendarInfo(System.ComponentModel.IContainer container) : this()
 		{

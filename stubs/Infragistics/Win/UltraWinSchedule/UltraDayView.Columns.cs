@@ -27,10 +27,10 @@ namespace Infragistics.Win.UltraWinSchedule
 			get { return this.GroupingStyle == DayViewGroupingStyle.DateWithinOwner; }
 		}
 
-		/// <summary>Whether a row of group headings stands over the columns' headings: where several owners show and ShowOwnerHeader allows.</summary>
+		/// <summary>Whether a row of group headings stands over the columns' headings: where several owners are visible (in view or scrolled out) and ShowOwnerHeader allows.</summary>
 		private bool GroupHeadingsShown
 		{
-			get { return this.ShowOwnerHeaderResolved && this.ShownOwners().Count > 1; }
+			get { return this.ShowOwnerHeaderResolved && this.CalendarInfo.VisibleOwners.Count > 1; }
 		}
 
 		/// <summary>Whether two columns are of one group: of one owner (grouped by owner), else of one date.</summary>
@@ -92,14 +92,22 @@ namespace Infragistics.Win.UltraWinSchedule
 			return 1;
 		}
 
-		/// <summary>How many of the columns show at once: all without a PreferredInViewColumnCount, else that many (under ViewDate whole dates).</summary>
+		/// <summary>How many of the columns show at once (sharing the width): PreferredInViewColumnCount of them (under ViewDate whole dates), else as many
+		/// as fit at PreferredColumnWidth, else all; never so many that a column is narrower than MinimumColumnWidth.</summary>
 		private int ColumnsInView(int count)
 		{
-			if (this.PreferredInViewColumnCount <= 0)
-				return count;
-			int inView = this.PreferredInViewColumnCount, step = this.ColumnStep(1);
-			if (this.ColumnScrolling == DayViewColumnScrolling.ViewDate)
-				inView = (inView + step - 1) / step * step;
+			int room = this.SlotsRight - DescriptorWidth, inView = count;
+			if (this.PreferredInViewColumnCount > 0)
+			{
+				int step = this.ColumnStep(1);
+				inView = this.PreferredInViewColumnCount;
+				if (this.ColumnScrolling == DayViewColumnScrolling.ViewDate)
+					inView = (inView + step - 1) / step * step;
+			}
+			else if (this.PreferredColumnWidth > 0 && room > 0)
+				inView = room / this.PreferredColumnWidth;
+			if (this.MinimumColumnWidth > 0 && room > 0)
+				inView = System.Math.Min(inView, room / this.MinimumColumnWidth);
 			return System.Math.Max(System.Math.Min(count, 1), System.Math.Min(count, inView));
 		}
 

@@ -2,7 +2,7 @@
 namespace Infragistics.Win.UltraWinSchedule
 {
 	/// <summary>
-	/// The stand-in draws no columns, so the counts of the columns in view are 0; a "Resolved" setting is the one set,
+	/// The stand-in's InViewColumns holds no columns (so InViewColumnCount is 0); a "Resolved" setting is the one set,
 	/// with Default counting as True.
 	/// </summary>
 	public partial class UltraDayView : ControlWithActivityBase, Infragistics.Shared.ISelectionManager
@@ -172,12 +172,6 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		private bool arrangingAllDayScrollBar;
-		public DefaultableBoolean AllowColumnResizing { get; set; }
-		public DefaultableBoolean ShowOwnerHeader { get; set; }
-		public int MaximumVisibleDays { get; set; }
-		public int MinimumColumnWidth { get; set; }
-		public int PreferredColumnWidth { get; set; }
-		public int PreferredInViewColumnCount { get; set; }
 
 		private int updateLevel;
 
@@ -224,7 +218,6 @@ namespace Infragistics.Win.UltraWinSchedule
 			else if (index >= top + this.ShownSlots)
 				this.ScrollToSlot(index - this.ShownSlots + 1);
 		}
-		public int PreferredInViewGroupCount { get; set; }
 		public bool AutoAppointmentCreate { get; set; } = true;
 		public string CurrentTimeZoneLabel { get; set; }
 		public string AdditionalTimeZoneLabel { get; set; }
@@ -301,14 +294,24 @@ namespace Infragistics.Win.UltraWinSchedule
 			get { return this.inViewColumns.Count; }
 		}
 
+		/// <summary>The owner groups (grouped by date: the dates) among the columns in view.</summary>
 		public int InViewGroupCount
 		{
-			get { return 0; }
+			get
+			{
+				System.Collections.Generic.List<System.Collections.Generic.KeyValuePair<VisibleDay, Owner>> columns = this.Columns();
+				int groups = 0;
+				for (int column = 0; column < columns.Count; column++)
+					if (column == 0 || !this.SameGroup(columns[column], columns[column - 1]))
+						groups++;
+				return groups;
+			}
 		}
 
+		/// <summary>All the columns of the days and owners shown, in view or scrolled out.</summary>
 		public int LogicalColumnCount
 		{
-			get { return 0; }
+			get { return this.AllColumns().Count; }
 		}
 
 		private TimeSlotInterval timeSlotInterval = TimeSlotInterval.ThirtyMinutes;
@@ -349,8 +352,9 @@ namespace Infragistics.Win.UltraWinSchedule
 			get
 			{
 				VisibleDaysCollection days = new VisibleDaysCollection();
+				// At most MaximumVisibleDays of them where that is set.
 				foreach (DateRange range in this.UseAlternateSelectedDateRanges ? this.CalendarInfo.AlternateSelectedDateRanges : this.CalendarInfo.SelectedDateRanges)
-					for (System.DateTime date = range.StartDate.Date; date <= range.EndDate.Date; date = date.AddDays(1))
+					for (System.DateTime date = range.StartDate.Date; date <= range.EndDate.Date && (this.maximumVisibleDays <= 0 || days.Count < this.maximumVisibleDays); date = date.AddDays(1))
 						days.Add(this.VisibleDayOf(date));
 				if (days.Count == 0)
 					days.Add(this.VisibleDayOf(System.DateTime.Today));
@@ -530,7 +534,8 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.ScrollToSlot(this.TopSlotIndex - System.Math.Sign(e.Delta) * 3);
 		}
 
-		/// <summary>The index of the slot drawn at the top: the first visible slot's, else the one at 7:00 (the first where that lies past the slots).</summary>
+		/// <summary>The index of the slot drawn at the top: the first visible slot's, else the one at 7:00 (the first where that lies past the slots),
+		/// at most the one from which the last slot shows at the bottom (0 where all slots fit).</summary>
 		private int TopSlotIndex
 		{
 			get
@@ -540,7 +545,9 @@ namespace Infragistics.Win.UltraWinSchedule
 				while (index < this.TimeSlots.Count - 1 && this.TimeSlots[index].ToFromMidnight <= top)
 					index++;
 				// A top past the slots (another logical day's) shows them from the first.
-				return this.TimeSlots.Count > 0 && top >= this.TimeSlots[this.TimeSlots.Count - 1].ToFromMidnight ? 0 : index;
+				if (this.TimeSlots.Count > 0 && top >= this.TimeSlots[this.TimeSlots.Count - 1].ToFromMidnight)
+					return 0;
+				return System.Math.Min(index, System.Math.Max(0, this.TimeSlots.Count - this.ShownSlots));
 			}
 		}
 
@@ -753,7 +760,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		protected override void OnMouseDown(System.Windows.Forms.MouseEventArgs e)
 		{
 			base.OnMouseDown(e);
-			if (this.InAppointmentGesture)
+			if (this.InAppointmentGesture || this.BeginColumnResize(e))
 				return;
 			bool bar;
 			if (this.AllDayScrolls(out bar) && !bar && (this.AllDayScrollButton(true).Contains(e.Location) || this.AllDayScrollButton(false).Contains(e.Location)))
@@ -771,9 +778,12 @@ namespace Infragistics.Win.UltraWinSchedule
 			if (time != null)
 			{
 				this.dragging = true;
+				// Shift extends the selection from its anchor to the clicked slot, within the anchor's day and owner (as a drag does).
+				bool extend = (System.Windows.Forms.Control.ModifierKeys & System.Windows.Forms.Keys.Shift) != 0 && this.selectionAnchor != null
+					&& this.selectionAnchor.Value.Date == time.Value.Date && owner == this.ActiveOwner;
 				// The selection is the clicked owner's: it becomes the active owner.
 				this.ActiveOwner = owner;
-				this.SelectTimeSlots(time.Value, time.Value);
+				this.SelectTimeSlots(extend ? this.selectionAnchor.Value : time.Value, time.Value);
 				// Under touch metrics a drag (a swipe) scrolls the slots instead of selecting them.
 				if (Infragistics.Win.Touch.UltraTouchProvider.IsTouchEnabled(this))
 				{
@@ -789,6 +799,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		protected override void OnMouseMove(System.Windows.Forms.MouseEventArgs e)
 		{
 			base.OnMouseMove(e);
+			if (this.DragColumnBorder(e))
+				return;
 			if (this.dragging && this.panFromY >= 0)
 			{
 				this.ScrollToSlot(this.panFromSlot + (this.panFromY - e.Y) / this.SlotHeight);
@@ -826,6 +838,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		protected override void OnMouseUp(System.Windows.Forms.MouseEventArgs e)
 		{
 			base.OnMouseUp(e);
+			// The release ends a column resize too.
+			this.resizeFromX = -1;
 			this.dragging = false;
 			this.panFromY = -1;
 		}
@@ -937,7 +951,7 @@ namespace Infragistics.Win.UltraWinSchedule
 				string text = day.Date.ToString(string.IsNullOrEmpty(this.DayTextFormat) ? "d" : this.DayTextFormat);
 				// Of several owners, a heading under its group's heading names its date (grouped by owner) or its owner (grouped by date);
 				// without group headings it names both, its group first.
-				if (owners.Count > 1)
+				if (owners.Count > 1 || groupHeadings)
 					text = groupHeadings ? (this.DatesWithinOwner ? text : columns[column].Value.ToString())
 						: this.DatesWithinOwner ? columns[column].Value + " - " + text : text + " - " + columns[column].Value;
 				// The heading is a heading area holding its caption's text element; the draw filter is asked about it (before and after

@@ -12,8 +12,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		private ContentAlignment calendarAlign = ContentAlignment.MiddleCenter;
 		private ResizeMode resizeMode;
 		private bool placeHoldersVisible;
-		private bool useAlternateMonthAppearances = true;
-		private DefaultableBoolean monthScrollButtonsVisible;
+		private bool useAlternateMonthAppearances;
+		private DefaultableBoolean monthScrollButtonsVisible, yearScrollButtonsVisible;
 		private Size minimumDaySize, monthPadding, monthHeaderPadding;
 		private MonthHeaderCaptionStyle monthHeaderCaptionStyle = MonthHeaderCaptionStyle.LongDescription;
 		private bool allowFocus = true;
@@ -28,11 +28,14 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>Whether the weeks lying wholly in the month before or after show as well (so that each month shows six weeks).</summary>
 		public bool PlaceHoldersVisible { get { return this.placeHoldersVisible; } set { this.placeHoldersVisible = value; this.Relayout(); } }
 
-		/// <summary>Whether every second month takes the look's alternate month appearances (its others the month appearances).</summary>
+		/// <summary>Whether every second month, counted from the current month, takes the look's alternate month appearances (the others the month appearances).</summary>
 		public bool UseAlternateMonthAppearances { get { return this.useAlternateMonthAppearances; } set { this.useAlternateMonthAppearances = value; this.Relayout(); } }
 
 		/// <summary>Whether the first and last month headers show buttons scrolling back and on a month (shown unless False).</summary>
 		public DefaultableBoolean MonthScrollButtonsVisible { get { return this.monthScrollButtonsVisible; } set { this.monthScrollButtonsVisible = value; this.Relayout(); } }
+
+		/// <summary>Whether the first and last month headers show buttons scrolling back and on a year, outside the month buttons (shown only where True).</summary>
+		public DefaultableBoolean YearScrollButtonsVisible { get { return this.yearScrollButtonsVisible; } set { this.yearScrollButtonsVisible = value; this.Relayout(); } }
 
 		/// <summary>The smallest size a day is shown at.</summary>
 		public Size MinimumDaySize { get { return this.minimumDaySize; } set { this.minimumDaySize = value; this.Relayout(); } }
@@ -107,10 +110,10 @@ namespace Infragistics.Win.UltraWinSchedule
 			}
 		}
 
-		/// <summary>Whether the date's month takes the alternate month appearances (every second month, where they are used).</summary>
+		/// <summary>Whether the date's month takes the alternate month appearances, where they are used: the current month doesn't, the months either side do, and so on.</summary>
 		internal bool IsAlternateMonth(DateTime date)
 		{
-			return this.UseAlternateMonthAppearances && date.Month % 2 == 0;
+			return this.UseAlternateMonthAppearances && ((date.Year - DateTime.Today.Year) * 12 + date.Month - DateTime.Today.Month) % 2 != 0;
 		}
 
 		/// <summary>Whether the scroll buttons show in the month headers.</summary>
@@ -119,7 +122,13 @@ namespace Infragistics.Win.UltraWinSchedule
 			get { return this.MonthHeadersVisible && this.MonthScrollButtonsVisible != DefaultableBoolean.False; }
 		}
 
-		/// <summary>Draws the month scroll buttons where they show.</summary>
+		/// <summary>Whether the year scroll buttons show in the month headers.</summary>
+		internal bool YearScrollButtonsShown
+		{
+			get { return this.MonthHeadersVisible && this.YearScrollButtonsVisible == DefaultableBoolean.True; }
+		}
+
+		/// <summary>Draws the month scroll buttons, and the year ones (a double arrow), where they show.</summary>
 		private void PaintScrollButtons(Graphics g)
 		{
 			MonthViewMulti.UltraMonthViewMultiUIElement element = this.UIElement;
@@ -127,6 +136,18 @@ namespace Infragistics.Win.UltraWinSchedule
 				ControlPaint.DrawScrollButton(g, element.ScrollBackRect, ScrollButton.Left, ButtonState.Flat);
 			if (!element.ScrollForwardRect.IsEmpty)
 				ControlPaint.DrawScrollButton(g, element.ScrollForwardRect, ScrollButton.Right, ButtonState.Flat);
+			foreach (Rectangle year in new[] { element.ScrollBackYearRect, element.ScrollForwardYearRect })
+			{
+				if (year.IsEmpty)
+					continue;
+				ControlPaint.DrawButton(g, year, ButtonState.Flat);
+				int direction = year == element.ScrollBackYearRect ? -1 : 1, y = year.Y + year.Height / 2, size = Math.Max(2, year.Height / 5);
+				for (int k = 0; k < 2; k++)
+				{
+					int tip = year.X + year.Width / 2 + direction * size * (1 - k);
+					g.FillPolygon(SystemBrushes.ControlText, new[] { new Point(tip, y), new Point(tip - direction * size, y - size), new Point(tip - direction * size, y + size) });
+				}
+			}
 		}
 
 		/// <summary>Whether the calendar lets the user select more than one day (week and month selection need that).</summary>
@@ -166,6 +187,11 @@ namespace Infragistics.Win.UltraWinSchedule
 			if (element.ScrollBackRect.Contains(e.Location) || element.ScrollForwardRect.Contains(e.Location))
 			{
 				this.ScrollMonths(this.FirstMonth, element.ScrollBackRect.Contains(e.Location) ? -1 : 1);
+				return true;
+			}
+			if (element.ScrollBackYearRect.Contains(e.Location) || element.ScrollForwardYearRect.Contains(e.Location))
+			{
+				this.ScrollMonths(this.FirstMonth, element.ScrollBackYearRect.Contains(e.Location) ? -12 : 12);
 				return true;
 			}
 			foreach (UIElement child in element.ChildElements)

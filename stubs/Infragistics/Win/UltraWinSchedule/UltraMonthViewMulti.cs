@@ -143,7 +143,8 @@ namespace Infragistics.Win.UltraWinSchedule
 					return;
 				if ((System.Windows.Forms.Control.ModifierKeys & System.Windows.Forms.Keys.Control) == 0)
 					this.CalendarInfo.ClearSelectedDays(null);
-				bool extended = this.CalendarInfo.SelectTypeDay == SelectType.Extended || this.CalendarInfo.SelectTypeDay == SelectType.ExtendedAutoDrag;
+				// An unset SelectTypeDay selects ranges, as Extended does.
+				bool extended = this.SelectsRanges;
 				if (!extended || (System.Windows.Forms.Control.ModifierKeys & System.Windows.Forms.Keys.Shift) == 0 || !this.pivotDate.HasValue)
 					this.pivotDate = day.Day.Date;
 				this.dragPivot = extended;
@@ -249,7 +250,6 @@ namespace Infragistics.Win.UltraWinSchedule
 		public UIElementBorderStyle BorderStyle { get; set; }
 		public Appearance ScrollButtonAppearance { get; set; }
 		public Appearance Appearance { get; set; } = new Appearance();
-		public DefaultableBoolean YearScrollButtonsVisible { get; set; }
 
 		public UIElementBorderStyle BorderStyleDay { get; set; }
 		public UIElementBorderStyle BorderStyleMonthHeader { get; set; }
@@ -300,21 +300,48 @@ namespace Infragistics.Win.UltraWinSchedule
 			}
 		}
 
-		/// <summary>The size the control needs to show the given number of month columns and rows (each day at its minimum size, 24 by 18 when none is set; the month padded by MonthPadding, its header by MonthHeaderPadding).</summary>
+		/// <summary>The size the control needs to show the given number of month columns and rows (each day at its minimum size, 24 by 18 when none is set; the month padded by MonthPadding, its header by MonthHeaderPadding, and wider by the year scroll buttons where they show).</summary>
 		public System.Drawing.Size GetControlSize(int columns, int rows)
 		{
 			int dayWidth = this.MinimumDaySize.Width > 0 ? this.MinimumDaySize.Width : 24;
 			int dayHeight = this.MinimumDaySize.Height > 0 ? this.MinimumDaySize.Height : 18;
-			int monthWidth = this.DaysOfWeekShown.Count * dayWidth + (this.WeekNumbersVisible ? MonthViewMulti.UltraMonthViewMultiUIElement.WeekNumberWidth : 0) + 2 * this.MonthPadding.Width;
+			int monthWidth = this.DaysOfWeekShown.Count * dayWidth + (this.WeekNumbersVisible ? MonthViewMulti.UltraMonthViewMultiUIElement.WeekNumberWidth : 0) + 2 * this.MonthPadding.Width
+				+ (this.YearScrollButtonsShown ? 2 * (MonthViewMulti.UltraMonthViewMultiUIElement.HeaderHeight + 2) : 0);
 			int monthHeight = 7 * dayHeight + (this.MonthHeadersVisible ? this.MonthHeaderHeight : 0) + 2 * this.MonthPadding.Height;
 			System.Drawing.Size border = this.Size - this.ClientSize;
 			return new System.Drawing.Size(columns * monthWidth + border.Width, rows * monthHeight + border.Height);
 		}
 
-		/// <summary>A change of the calendar (its first day of the week, selected days) lays the months out again.</summary>
+		/// <summary>A change of the calendar (its first day of the week, selected days) lays the months out again; a day newly made active,
+		/// else a newly selected first day, that no week shown holds scrolls its month into view.</summary>
 		protected override void OnCalendarViewChanged()
 		{
 			this.Relayout();
+			UltraCalendarInfo info = this.CalendarInfo;
+			System.DateTime? active = info.ActiveDay == null ? (System.DateTime?)null : info.ActiveDay.Date, selected = null;
+			foreach (DateRange range in info.SelectedDateRanges)
+				if (!selected.HasValue || range.StartDate < selected.Value)
+					selected = range.StartDate;
+			System.DateTime? follow = active != this.followedActive ? active : selected != this.followedSelected ? selected : null;
+			this.followedActive = active;
+			this.followedSelected = selected;
+			if (follow.HasValue && !this.WeekShown(this.UIElement, follow.Value))
+				this.EnsureVisible(info.GetMonth(follow.Value.Year, follow.Value.Month));
+		}
+
+		private System.DateTime? followedActive, followedSelected;
+
+		/// <summary>Whether one of the weeks shown holds the date.</summary>
+		private bool WeekShown(Infragistics.Win.UIElement element, System.DateTime date)
+		{
+			element.VerifyChildElements();
+			MonthViewMulti.WeekUIElement week = element as MonthViewMulti.WeekUIElement;
+			if (week != null)
+				return date >= week.Week.FirstDate && date < week.Week.FirstDate.AddDays(7);
+			foreach (Infragistics.Win.UIElement child in element.ChildElements)
+				if (this.WeekShown(child, date))
+					return true;
+			return false;
 		}
 
 		private void Relayout()
@@ -373,7 +400,7 @@ namespace Infragistics.Win.UltraWinSchedule
 					if (day != null)
 					{
 						dayAppearances = new System.Collections.Generic.List<AppearanceBase>(calendarLook.DayAppearances(day.Date, day.Day.Week));
-						// A day of an alternate (even) month takes the alternate month's day appearance, a day of another month the month day appearance.
+						// A day of an alternate month takes the alternate month's day appearance, a day of another month the month day appearance.
 						if (!day.IsTrailingDay)
 							dayAppearances.Add(this.IsAlternateMonth(day.Date) ? calendarLook.AlternateMonthDayAppearance : calendarLook.MonthDayAppearance);
 						dayAppearances.Add(day.IsTrailingDay ? calendarLook.TrailingDayAppearance : day.Date == System.DateTime.Today ? calendarLook.TodayAppearance : null);

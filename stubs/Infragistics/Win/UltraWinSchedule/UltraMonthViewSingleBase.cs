@@ -167,11 +167,15 @@ namespace Infragistics.Win.UltraWinSchedule
 			return day == null ? (System.DateTime?)null : day.Date;
 		}
 
-		/// <summary>A click on a day (not on an appointment) makes it the calendar's active and selected day and takes the focus.</summary>
+		/// <summary>A click on a day (not on an appointment) makes it the calendar's active and selected day and takes the focus. A click in an
+		/// owner's area makes that owner the active one where MaximumOwnersInView is set (where it is not, an active owner would show alone).</summary>
 		protected override void OnMouseDown(System.Windows.Forms.MouseEventArgs e)
 		{
 			base.OnMouseDown(e);
 			this.Focus();
+			Owner owner = e.Button == System.Windows.Forms.MouseButtons.Left && this.MaximumOwnersInView > 0 ? this.OwnerFromPoint(e.Location) : null;
+			if (owner != null)
+				this.ActiveOwner = owner;
 			Day day = e.Button == System.Windows.Forms.MouseButtons.Left && !this.InAppointmentGesture ? this.GetDayFromPoint(e.X, e.Y) : null;
 			if (day == null)
 				return;
@@ -277,24 +281,34 @@ namespace Infragistics.Win.UltraWinSchedule
 			get { return new System.Drawing.Size(System.Math.Max(1, (this.AreaWidth - this.WeekHeaderWidth) / 7), System.Math.Max(1, (this.ClientSize.Height - this.OwnerHeaderHeight - HeaderHeight) / this.WeeksShown)); }
 		}
 
-		/// <summary>The owners of the areas side by side: with OwnerDisplayStyle Separate, the active owner's alone where one is set, else
-		/// each visible owner has its own (at most MaximumOwnersInView where it is set); otherwise one area (null) holds all owners' activities.</summary>
+		/// <summary>The owners of the areas side by side: with OwnerDisplayStyle Separate, each visible owner has its own, at most MaximumOwnersInView
+		/// where it is set (from the first in view, moved just so far that the active owner is in view); where it is not set, the active owner's
+		/// alone where one is set. Otherwise one area (null) holds all owners' activities.</summary>
 		private System.Collections.Generic.List<Owner> AreaOwners()
 		{
 			System.Collections.Generic.List<Owner> owners = new System.Collections.Generic.List<Owner>();
+			int max = this.MaximumOwnersInView;
 			if (this.OwnerDisplayStyle == OwnerDisplayStyle.Separate)
 			{
-				if (this.ActiveOwner != null)
+				if (this.ActiveOwner != null && max <= 0)
 					owners.Add(this.ActiveOwner);
 				else
 					owners.AddRange(this.CalendarInfo.VisibleOwners);
 			}
-			if (this.MaximumOwnersInView > 0 && owners.Count > this.MaximumOwnersInView)
-				owners.RemoveRange(this.MaximumOwnersInView, owners.Count - this.MaximumOwnersInView);
+			if (max > 0 && owners.Count > max)
+			{
+				int active = owners.IndexOf(this.ActiveOwner);
+				if (active >= 0)
+					this.firstOwnerInView = System.Math.Max(System.Math.Min(this.firstOwnerInView, active), active - max + 1);
+				this.firstOwnerInView = System.Math.Min(this.firstOwnerInView, owners.Count - max);
+				owners = owners.GetRange(this.firstOwnerInView, max);
+			}
 			if (owners.Count == 0)
 				owners.Add(null);
 			return owners;
 		}
+
+		private int firstOwnerInView;
 
 		/// <summary>The owner of the area being drawn or last hit (null: all owners).</summary>
 		private Owner areaOwner;
@@ -344,7 +358,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		/// <summary>The activities of the date as they are listed in its cell: holidays, appointments (on each day they cover), then notes;
-		/// in an owner's area, only that owner's appointments and notes; only the kinds ActivityDisplayStyle shows.</summary>
+		/// in an owner's area, only that owner's appointments and notes (else only the visible owners'); only the kinds ActivityDisplayStyle shows.</summary>
 		private System.Collections.Generic.List<object> GetActivities(System.DateTime date)
 		{
 			System.Collections.Generic.List<object> activities = new System.Collections.Generic.List<object>();
@@ -357,13 +371,19 @@ namespace Infragistics.Win.UltraWinSchedule
 						activities.Add(holiday);
 			if ((shown & ActivityDisplayStyleEnum.Appointments) != 0)
 				foreach (Appointment appointment in info.GetShownAppointments(date, date.AddDays(1)))
-					if ((appointment.StartDateTime.Date == date || appointment.StartDateTime < date && appointment.EndDateTime > date) && (only == null || appointment.OwnerKey == only.Key))
+					if ((appointment.StartDateTime.Date == date || appointment.StartDateTime < date && appointment.EndDateTime > date) && (only == null ? ShownOwner(appointment.Owner) : appointment.OwnerKey == only.Key))
 						activities.Add(appointment);
 			if ((shown & ActivityDisplayStyleEnum.Notes) != 0)
 				foreach (Note note in info.Notes)
-					if (note.Date.Date == date && (only == null || note.Owner == only))
+					if (note.Date.Date == date && (only == null ? ShownOwner(note.Owner) : note.Owner == only))
 						activities.Add(note);
 			return activities;
+		}
+
+		/// <summary>Whether an activity of the owner shows where all owners share one area: a hidden owner's does not.</summary>
+		private static bool ShownOwner(Owner owner)
+		{
+			return owner == null || owner.Visible;
 		}
 
 		/// <summary>The activity listed at the point, or null.</summary>
@@ -525,11 +545,15 @@ namespace Infragistics.Win.UltraWinSchedule
 							break;
 						// Each activity line takes the look's appearance for its kind (the selected one's where it is selected) and a selected one is framed.
 						bool selected = activity is Appointment ? this.CalendarInfo.SelectedAppointments.Contains((Appointment)activity) : activity is Note && System.Linq.Enumerable.Contains(this.CalendarInfo.SelectedNotes, (Note)activity);
-						this.FillWith(g, line, activity is Holiday ? look.HolidayAppearance : activity is Appointment ? (selected ? look.SelectedAppointmentAppearance : look.AppointmentAppearance) : (selected ? look.SelectedNoteAppearance : look.NoteAppearance));
-						this.FillWith(g, line, activity is Holiday ? ((Holiday)activity).Appearance : activity is Appointment ? ((Appointment)activity).Appearance : ((Note)activity).Appearance);
+						// The text takes the last fore colour these appearances set (else the day's colour).
+						Appearance[] lineAppearances = { activity is Holiday ? look.HolidayAppearance : activity is Appointment ? (selected ? look.SelectedAppointmentAppearance : look.AppointmentAppearance) : (selected ? look.SelectedNoteAppearance : look.NoteAppearance),
+							activity is Holiday ? ((Holiday)activity).Appearance : activity is Appointment ? ((Appointment)activity).Appearance : ((Note)activity).Appearance };
+						foreach (Appearance appearance in lineAppearances)
+							this.FillWith(g, line, appearance);
 						if (selected)
 							g.DrawRectangle(System.Drawing.SystemPens.Highlight, line.X, line.Y, line.Width - 1, line.Height - 1);
-						System.Windows.Forms.TextRenderer.DrawText(g, text, this.Font, line, dayLook.ForeColor.IsEmpty ? this.ForeColor : dayLook.ForeColor, flags);
+						System.Drawing.Color lineFore = UltraCalendarLook.ForeColorOf(lineAppearances);
+						System.Windows.Forms.TextRenderer.DrawText(g, text, this.Font, line, !lineFore.IsEmpty ? lineFore : dayLook.ForeColor.IsEmpty ? this.ForeColor : dayLook.ForeColor, flags);
 					}
 				}
 			}

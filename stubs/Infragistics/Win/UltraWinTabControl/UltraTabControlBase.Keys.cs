@@ -15,11 +15,11 @@ namespace Infragistics.Win.UltraWinTabControl
 			get { return this.controlElement ?? (this.controlElement = new UltraTabControlUIElement(this)); }
 		}
 
-		/// <summary>Left and Right, and Ctrl+Tab with or without Shift, reach the key mappings.</summary>
+		/// <summary>The arrow keys, and Ctrl+Tab with or without Shift, reach the key mappings.</summary>
 		protected override bool IsInputKey(Keys keyData)
 		{
 			Keys key = keyData & Keys.KeyCode;
-			if ((keyData & Keys.Alt) == 0 && (key == Keys.Left || key == Keys.Right || key == Keys.Tab && (keyData & Keys.Control) != 0))
+			if ((keyData & Keys.Alt) == 0 && (key == Keys.Left || key == Keys.Right || key == Keys.Up || key == Keys.Down || key == Keys.Tab && (keyData & Keys.Control) != 0))
 				return true;
 			return base.IsInputKey(keyData);
 		}

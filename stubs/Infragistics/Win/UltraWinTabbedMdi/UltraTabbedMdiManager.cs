@@ -552,8 +552,9 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			if (tab == null || tab == this.lastActivatedTab)
 				return;
 			this.lastActivatedTab = tab;
+			// A tab click raised TabSelecting before activating the form (SelectTab); another activation raises it now.
 			CancelableMdiTabEventArgs selecting = new CancelableMdiTabEventArgs(tab);
-			if (this.TabSelecting != null)
+			if (tab != this.selectingTab && this.TabSelecting != null)
 				this.TabSelecting(this, selecting);
 			if (!selecting.Cancel && this.TabSelected != null)
 				this.TabSelected(this, new MdiTabEventArgs(tab));
@@ -975,11 +976,25 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			return MdiTabGroupStrip.Pick(setting(tab.Settings), tab.TabGroup != null ? setting(tab.TabGroup.TabSettings) : default(T), setting(this.TabSettings));
 		}
 
-		/// <summary>A tab click: activates the tab's form.</summary>
+		/// <summary>The tab whose click raised TabSelecting, while its form is being activated.</summary>
+		private MdiTab selectingTab;
+
+		/// <summary>A tab click: raises TabSelecting for another tab than the active one and, unless it is cancelled, activates the tab's form.</summary>
 		internal void SelectTab(MdiTab tab)
 		{
-			if (tab.Form != this.mdiParent.ActiveMdiChild || this.lastActivatedTab != tab)
-				this.ActivateTab(tab);
+			if (tab.Form == this.mdiParent.ActiveMdiChild && this.lastActivatedTab == tab)
+				return;
+			if (tab != this.lastActivatedTab)
+			{
+				CancelableMdiTabEventArgs selecting = new CancelableMdiTabEventArgs(tab);
+				if (this.TabSelecting != null)
+					this.TabSelecting(this, selecting);
+				if (selecting.Cancel)
+					return;
+			}
+			this.selectingTab = tab;
+			this.ActivateTab(tab);
+			this.selectingTab = null;
 		}
 
 		/// <summary>Whether the tab can be closed (its AllowClose is not False and its TabCloseAction not None).</summary>

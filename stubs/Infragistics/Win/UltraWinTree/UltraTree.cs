@@ -111,8 +111,12 @@ namespace Infragistics.Win.UltraWinTree
 			{
 				if (this.activeNode == value) return;
 				this.activeNode = value;
+				// The active cell moves with the node to its cell of the same column, where the node shows that column's cells.
 				if (this.activeCell != null && this.activeCell.Node != value)
-					this.ActiveCell = null;
+				{
+					UltraTreeColumnSet columnSet = value != null ? this.GetCellColumnSet(value) : null;
+					this.ActiveCell = columnSet != null && columnSet.Columns.IndexOf(this.activeCell.Column) >= 0 ? value.Cells[this.activeCell.Column] : null;
+				}
 				this.Invalidate();
 				this.SynchronizeCurrency(value);
 				if (this.AfterActivate != null)
@@ -1735,12 +1739,14 @@ namespace Infragistics.Win.UltraWinTree
 			{
 				e.Handled = true;
 				this.EndLabelEdit(true);
+				this.Focus();
 			}
 			else if (e.KeyCode == Keys.Enter && !(e.Shift && sender is TextBox && ((TextBox)sender).Multiline))
 			{
 				e.Handled = true;
 				e.SuppressKeyPress = true;
 				this.EndLabelEdit(false);
+				this.Focus();
 			}
 		}
 

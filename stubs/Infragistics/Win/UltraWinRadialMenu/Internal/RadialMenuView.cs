@@ -25,9 +25,26 @@ namespace Infragistics.Win.UltraWinRadialMenu.Internal
 			control.KeyPress += this.OnKeyPress;
 			control.GotFocus += (s, e) => control.Invalidate();
 			control.LostFocus += (s, e) => control.Invalidate();
+			control.MouseEnter += this.OnMouseEnter;
 		}
 
-		/// <summary>Escape goes back a level, else collapses the menu; a tool's key tip (a key of the shown level) activates the tool (drills into it when it has a level, else clicks it).</summary>
+		/// <summary>Notes the control that has the keyboard as the pointer comes over the menu, so that the menu can give it back as it closes.</summary>
+		private void OnMouseEnter(object sender, EventArgs e)
+		{
+			Control focused = this.control.FindForm();
+			while (focused != null && !focused.Focused)
+			{
+				Control inner = null;
+				foreach (Control child in focused.Controls)
+					if (child.ContainsFocus)
+						inner = child;
+				focused = inner;
+			}
+			if (focused != null && focused != this.control)
+				this.menu.KeyboardOwner = focused;
+		}
+
+		/// <summary>Escape goes back a level, else collapses the menu (the keyboard goes back to the control that had it); a tool's key tip (a key of the shown level) activates the tool (drills into it when it has a level, else clicks it).</summary>
 		private void OnKeyPress(object sender, KeyPressEventArgs e)
 		{
 			if (e.KeyChar == (char)Keys.Escape)
@@ -35,7 +52,10 @@ namespace Infragistics.Win.UltraWinRadialMenu.Internal
 				if (this.menu.CanNavigateBack)
 					this.menu.ClickCenterButton();
 				else
+				{
 					this.menu.Expanded = false;
+					this.menu.ReturnKeyboard();
+				}
 				e.Handled = true;
 				return;
 			}

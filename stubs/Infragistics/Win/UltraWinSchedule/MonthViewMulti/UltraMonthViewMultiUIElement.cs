@@ -15,14 +15,17 @@ namespace Infragistics.Win.UltraWinSchedule.MonthViewMulti
 		{
 		}
 
-		/// <summary>The month scroll buttons (in the first month's header and at the right of the top right one's), empty where none show.</summary>
+		/// <summary>The month scroll buttons (in the first month's header and at the right of the top right one's), empty where none show;
+		/// the year scroll buttons, where they show, take the outer places and the month buttons sit inside them.</summary>
 		internal Rectangle ScrollBackRect { get; private set; }
 		internal Rectangle ScrollForwardRect { get; private set; }
+		internal Rectangle ScrollBackYearRect { get; private set; }
+		internal Rectangle ScrollForwardYearRect { get; private set; }
 
 		protected override void PositionChildElements()
 		{
 			this.ChildElements.Clear();
-			this.ScrollBackRect = this.ScrollForwardRect = Rectangle.Empty;
+			this.ScrollBackRect = this.ScrollForwardRect = this.ScrollBackYearRect = this.ScrollForwardYearRect = Rectangle.Empty;
 			UltraMonthViewMulti view = this.Control as UltraMonthViewMulti;
 			if (view == null)
 				return;
@@ -64,11 +67,17 @@ namespace Infragistics.Win.UltraWinSchedule.MonthViewMulti
 					caption.TextHAlign = HAlign.Center;
 					month.ChildElements.Add(caption);
 					top += view.MonthHeaderHeight;
-					int button = Math.Min(HeaderHeight, caption.Rect.Height);
+					int button = Math.Min(HeaderHeight, caption.Rect.Height), inset = view.YearScrollButtonsShown ? button + 2 : 0;
+					Rectangle back = new Rectangle(caption.Rect.X + 2, caption.Rect.Y + (caption.Rect.Height - button) / 2, button, button);
+					Rectangle forward = new Rectangle(caption.Rect.Right - button - 2, back.Y, button, button);
+					if (view.YearScrollButtonsShown && row == 0 && column == 0)
+						this.ScrollBackYearRect = back;
+					if (view.YearScrollButtonsShown && row == 0 && column == dims.Width - 1)
+						this.ScrollForwardYearRect = forward;
 					if (view.MonthScrollButtonsShown && row == 0 && column == 0)
-						this.ScrollBackRect = new Rectangle(caption.Rect.X + 2, caption.Rect.Y + (caption.Rect.Height - button) / 2, button, button);
+						this.ScrollBackRect = new Rectangle(back.X + inset, back.Y, button, button);
 					if (view.MonthScrollButtonsShown && row == 0 && column == dims.Width - 1)
-						this.ScrollForwardRect = new Rectangle(caption.Rect.Right - button - 2, caption.Rect.Y + (caption.Rect.Height - button) / 2, button, button);
+						this.ScrollForwardRect = new Rectangle(forward.X - inset, back.Y, button, button);
 				}
 				int left = inner.X + (view.WeekNumbersVisible ? WeekNumberWidth : 0);
 				int dayWidth = Math.Max(1, (inner.Right - left) / columns.Count);

@@ -1,0 +1,78 @@
+using System;
+using System.Linq;
+using System.Reflection;
+using System.Windows.Forms;
+using AppointmentDialog2007_CS;
+using Infragistics.Win.UltraWinSchedule;
+using Infragistics.Win.UltraWinToolbars;
+using Xunit;
+
+namespace AppointmentDialog2007CS.Tests
+{
+    /// <summary>Issue 117: a daily appointment saved with a 15-minute reminder; its occurrence, opened from the day view, shows that reminder.</summary>
+    public class Issue117OccurrenceReminderTests : IDisposable
+    {
+        private readonly frmTestApp app = new frmTestApp();
+
+        public void Dispose()
+        {
+            foreach (Form form in Application.OpenForms.Cast<Form>().ToList())
+                form.Dispose();
+        }
+
+        private static ComboBoxTool ReminderTool(AppointmentDialog2007 dialog)
+        {
+            UltraToolbarsManager manager = (UltraToolbarsManager)typeof(AppointmentDialog2007).GetField("ultraToolbarsManager1", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(dialog);
+            return (ComboBoxTool)manager.Tools["Event_Options_Reminder"];
+        }
+
+        private static void ClickTool(AppointmentDialog2007 dialog, string key)
+        {
+            UltraToolbarsManager manager = (UltraToolbarsManager)typeof(AppointmentDialog2007).GetField("ultraToolbarsManager1", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(dialog);
+            typeof(UltraToolbarsManager).GetMethod("ClickTool", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(manager, new object[] { manager.Tools[key] });
+        }
+
+        [Fact]
+        public void DailyAppointmentWithAReminder_ItsOccurrenceShowsTheReminder()
+        {
+            this.app.Show();
+            UltraDayView dayView = (UltraDayView)this.app.Controls.Find("ultraDayView1", true).Single();
+            Appointment appointment = dayView.CalendarInfo.Appointments[0];
+            // The recurrence dialog is accepted as it opens (Daily, every day); the sample opens the occurrence itself on "Open the series".
+            Timer answer = new Timer { Interval = 50 };
+            answer.Tick += (s, e) =>
+            {
+                Form asking = Application.OpenForms.Cast<Form>().FirstOrDefault(f => f is RecurrenceDialog2007 || f is RecurrenceEditTypeDialog);
+                if (asking != null)
+                    Descendants(asking).OfType<Button>().First(b => b.Name == "OK" || b.Text == "Open the series").PerformClick();
+            };
+            answer.Start();
+            try
+            {
+                dayView.CalendarInfo.DisplayAppointmentDialog(appointment);
+                AppointmentDialog2007 dialog = Application.OpenForms.OfType<AppointmentDialog2007>().Single();
+                ReminderTool(dialog).SelectedIndex = 4;
+                ClickTool(dialog, "Event_Options_Recurrence");
+                ClickTool(dialog, "Event_Actions_Save");
+                Assert.NotNull(appointment.Recurrence);
+
+                int x = dayView.ClientSize.Width / 2;
+                int y = Enumerable.Range(0, dayView.ClientSize.Height).First(py => dayView.DateTimeFromPoint(new System.Drawing.Point(x, py)) > DateTime.Today.AddHours(9));
+                typeof(Control).GetMethod("OnMouseDoubleClick", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(dayView, new object[] { new MouseEventArgs(MouseButtons.Left, 2, x, y, 0) });
+            }
+            finally
+            {
+                answer.Dispose();
+            }
+
+            AppointmentDialog2007 occurrenceDialog = Application.OpenForms.OfType<AppointmentDialog2007>().Single();
+            Assert.Same(appointment, ((Appointment)typeof(AppointmentDialog2007).GetField("initialAppointment", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(occurrenceDialog)).RecurringAppointmentRoot);
+            Assert.Equal(4, ReminderTool(occurrenceDialog).SelectedIndex);
+        }
+
+        private static System.Collections.Generic.IEnumerable<Control> Descendants(Control parent)
+        {
+            return parent.Controls.Cast<Control>().SelectMany(c => new[] { c }.Concat(Descendants(c)));
+        }
+    }
+}

@@ -1,0 +1,58 @@
+using System;
+using System.Reflection;
+using System.Windows.Forms;
+using Infragistics.Win;
+using Infragistics.Win.UltraWinRadialMenu;
+using Infragistics.Win.UltraWinTabControl;
+using RadialMenuDemo;
+using Xunit;
+
+// Issue 116 (item 6): as the Font Type list closes, and as Escape closes the menu, the keyboard goes back to the text box that had it before the menu took it.
+public class Issue116RadialKeyboardTests
+{
+    private const BindingFlags Instance = BindingFlags.Instance | BindingFlags.NonPublic | BindingFlags.Public;
+
+    private static void Raise(Control control, string name, EventArgs e)
+    {
+        typeof(Control).GetMethod(name, Instance).Invoke(control, new object[] { e });
+    }
+
+    [Fact]
+    public void ClosingTheFontList_AndThenTheMenu_GivesTheKeyboardBackToTheTextBox()
+    {
+        SampleForm form = new SampleForm();
+        try
+        {
+            form.Show();
+            Application.DoEvents();
+            UltraRadialMenu menu = (UltraRadialMenu)typeof(SampleForm).GetField("ultraRadialMenu1", Instance).GetValue(form);
+            UltraTabControl tabs = (UltraTabControl)typeof(SampleForm).GetField("ultraTabControl1", Instance).GetValue(form);
+            Control menuControl = (Control)typeof(UltraRadialMenu).GetProperty("RadialMenuForm", Instance).GetValue(menu, null);
+            RichTextBox text = (RichTextBox)tabs.SelectedTab.TabPage.Controls[0];
+            text.Focus();
+            // The pointer comes over the menu and a click gives it the keyboard.
+            Raise(menuControl, "OnMouseEnter", EventArgs.Empty);
+            menuControl.Focus();
+            menu.Expanded = true;
+            RadialMenuTool fontType = menu.CenterTool.FindToolByKey("Font Type");
+            fontType.PerformDrillDown(true);
+            Application.DoEvents();
+            ValueList values = (ValueList)fontType.GetType().GetProperty("ValueList", Instance).GetValue(fontType, null);
+            ToolStripDropDown drop = (ToolStripDropDown)typeof(ValueList).GetField("dropDown", Instance).GetValue(values);
+            ListBox list = (ListBox)((ToolStripControlHost)drop.Items[0]).Control;
+            Raise(list, "OnKeyDown", new KeyEventArgs(Keys.Escape));
+            Application.DoEvents();
+            Assert.True(text.Focused);
+
+            // Again the menu takes the keyboard; Escape collapses it and hands the keyboard back.
+            menuControl.Focus();
+            Raise(menuControl, "OnKeyPress", new KeyPressEventArgs((char)Keys.Escape));
+            Assert.False(menu.Expanded);
+            Assert.True(text.Focused);
+        }
+        finally
+        {
+            form.Close();
+        }
+    }
+}
