@@ -47,12 +47,12 @@ namespace AppointmentDialog2007CS.Tests
             return (T)form.Controls.Find(name, true).Single();
         }
 
-        private static UltraToolbarsManager Toolbars(AppointmentDialog2007 dialog)
+        internal static UltraToolbarsManager Toolbars(AppointmentDialog2007 dialog)
         {
             return (UltraToolbarsManager)typeof(AppointmentDialog2007).GetField("ultraToolbarsManager1", Instance).GetValue(dialog);
         }
 
-        private static void Click(AppointmentDialog2007 dialog, string toolKey)
+        internal static void Click(AppointmentDialog2007 dialog, string toolKey)
         {
             UltraToolbarsManager manager = Toolbars(dialog);
             typeof(UltraToolbarsManager).GetMethod("ClickTool", Instance).Invoke(manager, new object[] { manager.Tools[toolKey] });

@@ -22,14 +22,7 @@ namespace AppointmentDialog2007CS.Tests
 
         private static ComboBoxTool ReminderTool(AppointmentDialog2007 dialog)
         {
-            UltraToolbarsManager manager = (UltraToolbarsManager)typeof(AppointmentDialog2007).GetField("ultraToolbarsManager1", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(dialog);
-            return (ComboBoxTool)manager.Tools["Event_Options_Reminder"];
-        }
-
-        private static void ClickTool(AppointmentDialog2007 dialog, string key)
-        {
-            UltraToolbarsManager manager = (UltraToolbarsManager)typeof(AppointmentDialog2007).GetField("ultraToolbarsManager1", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(dialog);
-            typeof(UltraToolbarsManager).GetMethod("ClickTool", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(manager, new object[] { manager.Tools[key] });
+            return (ComboBoxTool)AppointmentDialog2007Tests.Toolbars(dialog).Tools["Event_Options_Reminder"];
         }
 
         [Fact]
@@ -52,8 +45,8 @@ namespace AppointmentDialog2007CS.Tests
                 dayView.CalendarInfo.DisplayAppointmentDialog(appointment);
                 AppointmentDialog2007 dialog = Application.OpenForms.OfType<AppointmentDialog2007>().Single();
                 ReminderTool(dialog).SelectedIndex = 4;
-                ClickTool(dialog, "Event_Options_Recurrence");
-                ClickTool(dialog, "Event_Actions_Save");
+                AppointmentDialog2007Tests.Click(dialog, "Event_Options_Recurrence");
+                AppointmentDialog2007Tests.Click(dialog, "Event_Actions_Save");
                 Assert.NotNull(appointment.Recurrence);
 
                 int x = dayView.ClientSize.Width / 2;

@@ -37,15 +37,17 @@ namespace DataBindingCS.Tests
         public void EscapeDuringADrag_PutsTheAppointmentBack()
         {
             UltraCalendarInfo calendar = this.DayView.CalendarInfo;
-            // The last row is no series; its times follow the clock: it is dragged two hours down, or up late in the day.
+            // The last row is no series; its times follow the clock, so it is set to 10:00-11:00 and dragged two hours down.
             Appointment dragged = calendar.Appointments[199];
+            dragged.StartDateTime = dragged.StartDateTime.Date.AddHours(10);
+            dragged.EndDateTime = dragged.StartDateTime.AddHours(1);
             DateTime start = dragged.StartDateTime, end = dragged.EndDateTime;
             calendar.SelectedDateRanges.Clear();
             calendar.SelectedDateRanges.Add(start.Date);
             // Six of the owners' columns show at once: the appointment's owner's is scrolled into view.
             this.DayView.EnsureColumnInView(start.Date, dragged.Owner, false);
-            int hours = start.Hour < 12 ? 2 : -2;
-            this.DayView.EnsureTimeSlotVisible(hours > 0 ? start : start.AddHours(hours), true);
+            int hours = 2;
+            this.DayView.EnsureTimeSlotVisible(start, true);
             Rectangle box = (Rectangle)typeof(ControlWithActivityBase).GetMethod("AppointmentBounds", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.DayView, new object[] { dragged });
             Point from = new Point(box.Left + box.Width / 2, box.Top + 2), to = new Point(from.X, from.Y + hours * 2 * 18);
             this.Raise("OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, from.X, from.Y, 0));

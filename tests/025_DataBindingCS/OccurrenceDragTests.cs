@@ -39,6 +39,10 @@ namespace DataBindingCS.Tests
         {
             UltraCalendarInfo calendar = this.DayView.CalendarInfo;
             Appointment series = calendar.Appointments[0];
+            // The data's times follow the clock: the series is set to 10:00-11:00, so that its occurrence can be dragged two hours down.
+            TimeSpan length = series.EndDateTime - series.StartDateTime;
+            series.StartDateTime = series.StartDateTime.Date.AddHours(10);
+            series.EndDateTime = series.StartDateTime + length;
             Func<Appointment> occurrence = () => ((System.Collections.Generic.List<Appointment>)typeof(UltraCalendarInfo).GetMethod("GetShownAppointments", BindingFlags.Instance | BindingFlags.NonPublic)
                 .Invoke(calendar, new object[] { series.StartDateTime.Date.AddDays(2), series.StartDateTime.Date.AddDays(3) })).Single(a => a.RecurringAppointmentRoot == series);
             Appointment dragged = occurrence();
@@ -47,9 +51,8 @@ namespace DataBindingCS.Tests
             calendar.SelectedDateRanges.Add(start.Date);
             // Six of the owners' columns show at once: the occurrence's owner's is scrolled into view.
             this.DayView.EnsureColumnInView(start.Date, dragged.Owner, false);
-            // Two hours down, or up for an occurrence late in the day (the data's times follow the clock).
-            int hours = start.Hour < 12 ? 2 : -2;
-            this.DayView.EnsureTimeSlotVisible(hours > 0 ? start : start.AddHours(hours), true);
+            int hours = 2;
+            this.DayView.EnsureTimeSlotVisible(start, true);
             Rectangle box = (Rectangle)typeof(ControlWithActivityBase).GetMethod("AppointmentBounds", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.DayView, new object[] { dragged });
             Point from = new Point(box.Left + box.Width / 2, box.Top + 2), to = new Point(from.X, from.Y + hours * 2 * 18);
             this.Mouse("OnMouseDown", MouseButtons.Left, from);

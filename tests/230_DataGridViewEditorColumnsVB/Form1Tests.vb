@@ -164,16 +164,14 @@ Public Class Form1Tests
             ' The option set shows its item's text too, but is edited by its options (Issue115ProgressOptionSetTests).
             grid.Rows(0).Cells("UltraOptionSetEditorColumn").Value = 0
             Assert.Equal("A", grid.Rows(0).Cells("UltraOptionSetEditorColumn").FormattedValue)
-            For Each name In {"UltraGridComboColumn"}
-                Dim cell = grid.Rows(0).Cells(name)
-                cell.Value = 0
-                Assert.Equal("A", cell.FormattedValue)
-                grid.CurrentCell = cell
-                grid.BeginEdit(True)
-                grid.EditingControl.Text = "C"
-                Assert.True(grid.EndEdit())
-                Assert.Equal(2, cell.Value)
-            Next
+            Dim cell = grid.Rows(0).Cells("UltraGridComboColumn")
+            cell.Value = 0
+            Assert.Equal("A", cell.FormattedValue)
+            grid.CurrentCell = cell
+            grid.BeginEdit(True)
+            grid.EditingControl.Text = "C"
+            Assert.True(grid.EndEdit())
+            Assert.Equal(2, cell.Value)
         Finally
             form.Close()
         End Try

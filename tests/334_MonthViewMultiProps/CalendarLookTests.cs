@@ -65,6 +65,35 @@ public class CalendarLookTests
 		});
 	}
 
+	private static bool Yellow(UltraMonthViewMulti view, DateTime date)
+	{
+		Rectangle day = Find(view.UIElement, date);
+		Assert.False(day.IsEmpty);
+		using (Bitmap bitmap = new Bitmap(view.Width, view.Height))
+		{
+			view.DrawToBitmap(bitmap, new Rectangle(Point.Empty, view.Size));
+			return bitmap.GetPixel(day.X + 2, day.Y + 2).ToArgb() == Color.Yellow.ToArgb();
+		}
+	}
+
+	// Issue 117, item 6: alternate months show only with the box ticked, counted from the current month (the next month alternates, this one doesn't).
+	[Fact]
+	public void AlternateMonths_ShowOnlyWhenTicked_AndTheMonthAfterThisOneAlternates()
+	{
+		Run((form, view) =>
+		{
+			Field<ListBox>(form, "listBoxLookAppearances").SelectedItem = PropertyIds.AlternateMonthDayAppearance;
+			view.CalendarLook.AlternateMonthDayAppearance.BackColor = Color.Yellow;
+			DateTime thisMonth = new DateTime(DateTime.Today.Year, DateTime.Today.Month, 10), nextMonth = thisMonth.AddMonths(1);
+
+			Assert.False(Field<CheckBox>(form, "chkUseAlternateMonthAppearance").Checked);
+			Assert.False(Yellow(view, nextMonth));
+			Field<CheckBox>(form, "chkUseAlternateMonthAppearance").Checked = true;
+			Assert.True(Yellow(view, nextMonth));
+			Assert.False(Yellow(view, thisMonth));
+		});
+	}
+
 	[Fact]
 	public void ADragWithExtendedDaySelection_SelectsTheDaysBetween()
 	{

@@ -1444,13 +1444,6 @@ Public Class FormsATests
         End Try
     End Sub
 
-    ''' <summary>The bounds of the row's element (the row as drawn), empty while it isn't shown.</summary>
-    Private Shared Function RowBounds(ByVal grid As UltraGrid, ByVal row As UltraGridRow) As Rectangle
-        grid.Refresh()
-        Dim element As Infragistics.Win.UIElement = grid.DisplayLayout.UIElement.GetDescendant(GetType(RowUIElement), row)
-        Return If(element Is Nothing, Rectangle.Empty, element.Rect)
-    End Function
-
     Private Shared Function PixelAt(ByVal grid As UltraGrid, ByVal x As Integer, ByVal y As Integer) As Integer
         Using picture As New Bitmap(grid.Width, grid.Height)
             grid.DrawToBitmap(picture, New Rectangle(0, 0, grid.Width, grid.Height))

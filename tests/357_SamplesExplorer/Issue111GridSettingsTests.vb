@@ -9,11 +9,6 @@ Imports Xunit
 ' Issue 111 (items 2-5): the summary footer's caption, the preview's lines, the space between bands and the add row's prompt column.
 Public Class Issue111GridSettingsTests
 
-    Private Shared Function RowBounds(ByVal grid As UltraGrid, ByVal row As UltraGridRow) As Rectangle
-        grid.Refresh()
-        Return grid.DisplayLayout.UIElement.GetDescendant(GetType(RowUIElement), row).Rect
-    End Function
-
     ''' <summary>How many pixels of the grid's area the test picks.</summary>
     Private Shared Function CountPixels(ByVal grid As UltraGrid, ByVal area As Rectangle, ByVal pick As Func(Of Color, Boolean)) As Integer
         Dim count As Integer = 0

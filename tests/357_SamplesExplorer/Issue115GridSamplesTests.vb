@@ -1,7 +1,6 @@
 Imports System.Collections.Generic
 Imports System.Drawing
 Imports System.Linq
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports Infragistics.Win.UltraWinGrid
 Imports SamplesExplorer
@@ -11,14 +10,8 @@ Imports Xunit
 ' the empty rows' looks and the Appearances sample's menu.
 Public Class Issue115GridSamplesTests
 
-    Private Shared Function RowTop(ByVal grid As UltraGrid, ByVal row As UltraGridRow) As Integer?
-        grid.Refresh()
-        Dim element As Infragistics.Win.UIElement = grid.DisplayLayout.UIElement.GetDescendant(GetType(RowUIElement), row)
-        Return If(element Is Nothing, CType(Nothing, Integer?), element.Rect.Top)
-    End Function
-
     Private Shared Sub Press(ByVal grid As UltraGrid, ByVal x As Integer, ByVal y As Integer)
-        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+        Invoke(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
     End Sub
 
     ''' <summary>How many pixels of what the screen shows of the control the test picks, once the screen shows at least the least (or after some seconds).</summary>
@@ -52,10 +45,10 @@ Public Class Issue115GridSamplesTests
             form.ultraCheckEditorOutlookGroupBy.Checked = False
             Dim grid As UltraGrid = form.UltraGrid1
             Dim rows As List(Of UltraGridRow) = grid.Rows.Cast(Of UltraGridRow)().ToList()
-            Dim firstTop As Integer = RowTop(grid, rows(0)).Value
-            grid.GetType().GetMethod("OnMouseWheel", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.None, 0, 100, firstTop + 5, -120)})
-            Assert.Null(RowTop(grid, rows(0)))
-            Assert.Equal(firstTop, rows.Select(Function(r) RowTop(grid, r)).Where(Function(t) t.HasValue).Min())
+            Dim firstTop As Integer = RowBounds(grid, rows(0)).Top
+            Invoke(grid, "OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 100, firstTop + 5, -120))
+            Assert.True(RowBounds(grid, rows(0)).IsEmpty)
+            Assert.Equal(firstTop, rows.Select(Function(r) RowBounds(grid, r)).Where(Function(b) Not b.IsEmpty).Min(Function(b) b.Top))
         Finally
             explorer.Dispose()
         End Try

@@ -10,11 +10,6 @@ Imports Xunit
 ' setting (which the Row Sizing combo lists) all rows of the band; Custom Edit hides its picker after a row is sized (AfterRowResize).
 Public Class Issue115RowSizingTests
 
-    Private Shared Function RowBounds(ByVal grid As UltraGrid, ByVal row As UltraGridRow) As Rectangle
-        grid.Refresh()
-        Return grid.DisplayLayout.UIElement.GetDescendant(GetType(RowUIElement), row).Rect
-    End Function
-
     ''' <summary>Presses the row's row selector at its bottom edge, drags the edge down by the distance and lets go.</summary>
     Private Shared Sub DragBottomEdge(ByVal grid As UltraGrid, ByVal row As UltraGridRow, ByVal distance As Integer)
         grid.Refresh()

@@ -1,7 +1,9 @@
+Imports System.Drawing
 Imports System.IO
 Imports System.Linq
 Imports System.Reflection
 Imports System.Windows.Forms
+Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinTree
 Imports SamplesExplorer
 
@@ -42,6 +44,13 @@ Friend Module TestHelpers
         Dim p As PropertyInfo = owner.GetType().GetProperty(name, flags)
         If p IsNot Nothing Then Return DirectCast(p.GetValue(owner, Nothing), T)
         Return DirectCast(owner.GetType().GetField(name, flags).GetValue(owner), T)
+    End Function
+
+    ''' <summary>The bounds of the row's element (the row as drawn), empty while it isn't shown.</summary>
+    Friend Function RowBounds(ByVal grid As UltraGrid, ByVal row As UltraGridRow) As Rectangle
+        grid.Refresh()
+        Dim element As Infragistics.Win.UIElement = grid.DisplayLayout.UIElement.GetDescendant(GetType(RowUIElement), row)
+        Return If(element Is Nothing, Rectangle.Empty, element.Rect)
     End Function
 
     Friend Sub Invoke(ByVal owner As Object, ByVal name As String, ByVal ParamArray args As Object())

@@ -1,5 +1,6 @@
 using System;
 using System.Collections.Generic;
+using System.Drawing;
 using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
@@ -183,6 +184,62 @@ namespace TouchEnabledScheduleControls.Tests
                 this.Call("UltraDesktopAlertButtonClicked", alert, new AlertButtonClickedEventArgs(window, alert.AlertButtons["DismissButton"])));
             Assert.False(appointment.Reminder.Enabled);
             Assert.NotEmpty(boxes);
+        }
+
+        private static int[] Pixels(Control control)
+        {
+            using (Bitmap bitmap = new Bitmap(control.Width, control.Height))
+            {
+                control.DrawToBitmap(bitmap, new Rectangle(Point.Empty, control.Size));
+                List<int> pixels = new List<int>();
+                for (int x = 0; x < bitmap.Width; x++)
+                    for (int y = 0; y < bitmap.Height; y++)
+                        pixels.Add(bitmap.GetPixel(x, y).ToArgb());
+                return pixels.ToArray();
+            }
+        }
+
+        // Issue 117, item 7: the alert shows the pin button the sample asks for.
+        [Fact]
+        public void TheAlertShowsAPinButton_WhoseClickPinsTheWindow()
+        {
+            this.Click(5, "btnShowDesktopAlert");
+            UltraDesktopAlert alert = this.Member<UltraDesktopAlert>("ultraDesktopAlert1");
+            UltraDesktopAlertWindowInfo window = alert.Show(this.Member<UltraDesktopAlertShowWindowInfo>("windowInfo"));
+            Application.DoEvents();
+            // The pin button is the caption's button before the close button ("X").
+            Control[] buttons = window.DesktopAlertWindow.Controls.OfType<Label>().Where(l => l.BorderStyle == BorderStyle.FixedSingle).OrderBy(l => l.Left).ToArray();
+            Assert.Equal(new[] { "", "X" }, buttons.Select(b => b.Text).ToArray());
+            int[] unpinned = Pixels(buttons[0]);
+            typeof(Control).GetMethod("OnClick", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(buttons[0], new object[] { EventArgs.Empty });
+
+            Assert.NotEqual(unpinned, Pixels(buttons[0]));
+            Assert.True(alert.IsOpen(window));
+            alert.Close(window);
+        }
+
+        private static DateTime FirstShown(UltraMonthViewMulti view)
+        {
+            Month month = view.VisibleMonths[0].Month;
+            return new DateTime(month.Year.YearNumber, month.MonthNumber, 1);
+        }
+
+        // Issue 117, item 7: the year scroll buttons the sample turns on show and scroll a year.
+        [Fact]
+        public void TheOuterButtonOfTheFirstMonthHeader_ScrollsBackAYear_AndItsInnerOneAMonth()
+        {
+            Infragistics.Win.UltraWinTabControl.UltraTabControl tabs = this.Member<Infragistics.Win.UltraWinTabControl.UltraTabControl>("ultraTabControl1");
+            tabs.SelectedTab = tabs.Tabs[3];
+            Application.DoEvents();
+            UltraMonthViewMulti view = this.Member<UltraMonthViewMulti>("ultraMonthViewMulti1");
+            DateTime first = FirstShown(view);
+            Rectangle header = view.UIElement.ChildElements[0].ChildElements.OfType<TextUIElement>().First().Rect;
+            MethodInfo down = typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic);
+
+            down.Invoke(view, new object[] { new MouseEventArgs(MouseButtons.Left, 1, header.X + 10, header.Y + header.Height / 2, 0) });
+            Assert.Equal(first.AddYears(-1), FirstShown(view));
+            down.Invoke(view, new object[] { new MouseEventArgs(MouseButtons.Left, 1, header.X + 32, header.Y + header.Height / 2, 0) });
+            Assert.Equal(first.AddYears(-1).AddMonths(-1), FirstShown(view));
         }
 
         [Fact]

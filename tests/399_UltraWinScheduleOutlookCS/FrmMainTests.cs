@@ -36,12 +36,6 @@ namespace UltraWinSchedule_Outlook_CS.Tests
 
         private static UltraCalendarInfo Info(frmMain form) { return Get<UltraCalendarInfo>(form, "ultraCalendarInfo1"); }
 
-        private static void ClickTool(frmMain form, string key)
-        {
-            UltraToolbarsManager manager = Get<UltraToolbarsManager>(form, "ultraToolbarsManager1");
-            Call(form, "ultraToolbarsManager1_ToolClick", manager, new ToolClickEventArgs(manager.Tools[key]));
-        }
-
         private static void ClickNavigator(frmMain form, string button)
         {
             Outlook2007Navigator navigator = Get<Outlook2007Navigator>(form, "outlook2007Navigator1");

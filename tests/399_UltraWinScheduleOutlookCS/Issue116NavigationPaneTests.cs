@@ -1,5 +1,4 @@
 using System.Drawing;
-using System.Reflection;
 using System.Windows.Forms;
 using Infragistics.Win.UltraWinExplorerBar;
 using Xunit;
@@ -27,7 +26,7 @@ namespace UltraWinSchedule_Outlook_CS.Tests
                 int fourHeaders = calendar.Height;
                 Rectangle button = bar.UIElement.GetDescendant(typeof(NavigationOverflowQuickCustomizeButtonUIElement)).Rect;
 
-                typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(bar, new object[] { new MouseEventArgs(MouseButtons.Left, 1, button.X + button.Width / 2, button.Y + button.Height / 2, 0) });
+                Call(bar, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, button.X + button.Width / 2, button.Y + button.Height / 2, 0));
                 ContextMenuStrip menu = Get<ContextMenuStrip>(bar, "quickCustomizeMenu");
                 Assert.True(menu.Visible);
                 Assert.Equal(new[] { "Show More Buttons", "Show Fewer Buttons" }, new[] { menu.Items[0].Text, menu.Items[1].Text });

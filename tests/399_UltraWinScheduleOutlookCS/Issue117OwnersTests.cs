@@ -1,9 +1,7 @@
 using System;
 using System.Drawing;
-using System.Reflection;
 using System.Windows.Forms;
 using Infragistics.Win.UltraWinSchedule;
-using Infragistics.Win.UltraWinToolbars;
 using Xunit;
 using static UltraWinSchedule_Outlook_CS.Tests.TestSupport;
 
@@ -34,12 +32,6 @@ namespace UltraWinSchedule_Outlook_CS.Tests
             }
         }
 
-        private static void ClickTool(frmMain form, string key)
-        {
-            UltraToolbarsManager manager = Get<UltraToolbarsManager>(form, "ultraToolbarsManager1");
-            Call(form, "ultraToolbarsManager1_ToolClick", manager, new ToolClickEventArgs(manager.Tools[key]));
-        }
-
         /// <summary>A point of the view where the activity is listed, or null.</summary>
         private static Point? Where(UltraMonthViewSingleBase view, object activity)
         {
@@ -61,7 +53,7 @@ namespace UltraWinSchedule_Outlook_CS.Tests
                 Point inJd = new Point(weekView.ClientSize.Width * 3 / 4, weekView.ClientSize.Height / 2);
                 Assert.Equal("jd", weekView.OwnerFromPoint(inJd).Key);
                 foreach (string handler in new[] { "OnMouseDown", "OnMouseUp" })
-                    typeof(Control).GetMethod(handler, BindingFlags.Instance | BindingFlags.NonPublic).Invoke(weekView, new object[] { new MouseEventArgs(MouseButtons.Left, 1, inJd.X, inJd.Y, 0) });
+                    Call(weekView, handler, new MouseEventArgs(MouseButtons.Left, 1, inJd.X, inJd.Y, 0));
 
                 ClickTool(form, "AddNote");
                 Note note = Assert.Single(info.Notes);

@@ -2,10 +2,11 @@ using System;
 using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
+using Infragistics.Win.UltraWinToolbars;
 
 namespace UltraWinSchedule_Outlook_CS.Tests
 {
-    /// <summary>Reaches the forms' private fields and handlers, and answers a dialog once it is shown.</summary>
+    /// <summary>Reaches the forms' private fields and handlers, clicks their tools, and answers a dialog once it is shown.</summary>
     internal static class TestSupport
     {
         private const BindingFlags All = BindingFlags.Instance | BindingFlags.Static | BindingFlags.Public | BindingFlags.NonPublic;
@@ -45,6 +46,13 @@ namespace UltraWinSchedule_Outlook_CS.Tests
                 action(form);
             };
             Application.Idle += idle;
+        }
+
+        /// <summary>Clicks the toolbar tool of the key, as the form's ToolClick handler sees it.</summary>
+        public static void ClickTool(frmMain form, string key)
+        {
+            UltraToolbarsManager manager = Get<UltraToolbarsManager>(form, "ultraToolbarsManager1");
+            Call(form, "ultraToolbarsManager1_ToolClick", manager, new ToolClickEventArgs(manager.Tools[key]));
         }
 
         public static Control Find(Control parent, string name)

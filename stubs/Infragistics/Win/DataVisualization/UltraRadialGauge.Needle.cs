@@ -45,6 +45,12 @@ namespace Infragistics.Win.DataVisualization
             return new PointF(this.Center.X + (float)(Math.Cos(radians) * extent * this.Radius), this.Center.Y + (float)(Math.Sin(radians) * extent * this.Radius));
         }
 
+        /// <summary>The needle's tip: at the value's angle, out to its end extent (0.6 where none is set).</summary>
+        private PointF NeedleTip
+        {
+            get { return this.PointAt(this.AngleOf(this.Value), this.NeedleEndExtent > 0 ? this.NeedleEndExtent : 0.6); }
+        }
+
         /// <summary>The colour a brush paints (a gradient's first stop), or the fallback.</summary>
         private static Color ColorOf(Brush brush, Color fallback)
         {
@@ -86,7 +92,7 @@ namespace Infragistics.Win.DataVisualization
                 TextRenderer.DrawText(g, label, this.Font, new System.Drawing.Point((int)(at.X - size.Width / 2f), (int)(at.Y - size.Height / 2f)), this.ForeColor);
             }
             using (Pen pen = new Pen(ColorOf(this.NeedleBrush, SystemColors.ControlText), 4))
-                g.DrawLine(pen, c, this.PointAt(this.AngleOf(this.Value), this.NeedleEndExtent > 0 ? this.NeedleEndExtent : 0.6));
+                g.DrawLine(pen, c, this.NeedleTip);
             using (SolidBrush brush = new SolidBrush(ColorOf(this.NeedlePivotBrush, SystemColors.ControlText)))
                 g.FillEllipse(brush, c.X - 7, c.Y - 7, 14, 14);
         }
@@ -98,7 +104,7 @@ namespace Infragistics.Win.DataVisualization
             if (e.Button != MouseButtons.Left || !this.IsNeedleDraggingEnabled)
                 return;
             PointF c = this.Center;
-            PointF tip = this.PointAt(this.AngleOf(this.Value), this.NeedleEndExtent > 0 ? this.NeedleEndExtent : 0.6);
+            PointF tip = this.NeedleTip;
             // The distance from the press to the needle's line from the pivot to its tip.
             double dx = tip.X - c.X, dy = tip.Y - c.Y;
             double t = Math.Max(0, Math.Min(1, ((e.X - c.X) * dx + (e.Y - c.Y) * dy) / Math.Max(1, dx * dx + dy * dy)));

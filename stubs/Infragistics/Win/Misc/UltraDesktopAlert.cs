@@ -120,7 +120,7 @@ namespace Infragistics.Win.Misc
 			System.Windows.Forms.ToolTip tips = new System.Windows.Forms.ToolTip();
 			window.Disposed += (s, e) => tips.Dispose();
 
-			// Caption line: its image, the caption link, the drop-down and close buttons.
+			// Caption line: its image, the caption link, the pin, drop-down and close buttons.
 			int x = 6;
 			if (this.CaptionAreaAppearance.Image is Image)
 			{

@@ -84,12 +84,8 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 				return;
 			}
-			if (e.Button != MouseButtons.None)
-				return;
-			if (this.SizableColumnAt(e.Location) != null)
-				this.Cursor = Cursors.SizeWE;
-			else if (this.Cursor == Cursors.SizeWE)
-				this.Cursor = Cursors.Default;
+			if (e.Button == MouseButtons.None)
+				this.FollowSizingCursor(this.SizableColumnAt(e.Location) != null, Cursors.SizeWE);
 		}
 
 		private void OnColumnSizingMouseUp(object sender, MouseEventArgs e)

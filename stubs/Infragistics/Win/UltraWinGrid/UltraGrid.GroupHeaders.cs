@@ -51,7 +51,7 @@ namespace Infragistics.Win.UltraWinGrid
 			return (allow == DefaultableBoolean.Default ? this.displayLayout.Override.AllowGroupCollapsing : allow) == DefaultableBoolean.True;
 		}
 
-		/// <summary>Adds the group header line above a group layout band's captions.</summary>
+		/// <summary>Adds the group header lines (as many as its highest caption takes) above the captions of a band that shows groups.</summary>
 		private void AddGroupHeaderLine(RowsCollection rows, List<object> lines)
 		{
 			if ((rows.Band.RowLayoutStyle != RowLayoutStyle.GroupLayout && !UsesGroupColumns(rows.Band)) || rows.Band.Groups.Count == 0)

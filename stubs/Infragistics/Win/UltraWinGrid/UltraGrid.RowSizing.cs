@@ -107,11 +107,16 @@ namespace Infragistics.Win.UltraWinGrid
 				}
 				return;
 			}
-			if (e.Button != MouseButtons.None)
-				return;
-			if (this.SizableRowAt(e.Location) != null)
-				this.Cursor = Cursors.SizeNS;
-			else if (this.Cursor == Cursors.SizeNS)
+			if (e.Button == MouseButtons.None)
+				this.FollowSizingCursor(this.SizableRowAt(e.Location) != null, Cursors.SizeNS);
+		}
+
+		/// <summary>Shows the sizing cursor while the mouse is over an edge it may size (a row's here, a column's in UltraGrid.ColumnSizing.cs), and the default one as it leaves such an edge.</summary>
+		private void FollowSizingCursor(bool sizable, Cursor cursor)
+		{
+			if (sizable)
+				this.Cursor = cursor;
+			else if (this.Cursor == cursor)
 				this.Cursor = Cursors.Default;
 		}
 

@@ -32,8 +32,15 @@ namespace Infragistics.Win.UltraWinGrid
 			if (column == null || string.IsNullOrEmpty(prompt) || (this.activeCell != null && this.activeCell.Row == row))
 				return;
 			foreach (KeyValuePair<UltraGridColumn, Rectangle> cell in this.GetCellBounds(row.Band, y).Where(c => c.Key == column && c.Value.Width > 0))
-				using (Font font = AppearancePainting.CreateFont(this.Font, this.displayLayout.Override.TemplateAddRowPromptAppearance.FontData))
-					TextRenderer.DrawText(graphics, prompt, font ?? this.Font, Rectangle.Inflate(new Rectangle(cell.Value.X, y, cell.Value.Width, this.LineHeight), -3, 0), AppearanceFore(this.displayLayout.Override.TemplateAddRowPromptAppearance, SystemColors.GrayText), flags);
+				this.DrawPromptText(graphics, prompt, Rectangle.Inflate(new Rectangle(cell.Value.X, y, cell.Value.Width, this.LineHeight), -3, 0), flags);
+		}
+
+		/// <summary>Draws the add row's prompt in the bounds in the prompt appearance's font (else the grid's) and colour (else grey).</summary>
+		private void DrawPromptText(Graphics graphics, string prompt, Rectangle bounds, TextFormatFlags flags)
+		{
+			Appearance appearance = this.displayLayout.Override.TemplateAddRowPromptAppearance;
+			using (Font font = AppearancePainting.CreateFont(this.Font, appearance.FontData))
+				TextRenderer.DrawText(graphics, prompt, font ?? this.Font, bounds, AppearanceFore(appearance, SystemColors.GrayText), flags);
 		}
 	}
 }

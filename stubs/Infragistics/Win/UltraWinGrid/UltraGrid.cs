@@ -2216,8 +2216,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (string.IsNullOrEmpty(prompt) || (this.activeCell != null && this.activeCell.Row == row) || this.SpecialRowPromptColumn(row.Band) != null)
 				return false;
 			Rectangle bounds = new Rectangle(this.RowIndent(row.Band) + 3, y, this.ClientSize.Width - this.RowIndent(row.Band) - 6, this.LineHeight);
-			using (Font font = AppearancePainting.CreateFont(this.Font, this.displayLayout.Override.TemplateAddRowPromptAppearance.FontData))
-				TextRenderer.DrawText(graphics, prompt, font ?? this.Font, bounds, AppearanceFore(this.displayLayout.Override.TemplateAddRowPromptAppearance, SystemColors.GrayText), flags);
+			this.DrawPromptText(graphics, prompt, bounds, flags);
 			return true;
 		}
 

@@ -180,6 +180,14 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.dropDown.Show(this, new Point(this.DropDownAlignRight ? this.Width - panel.Width - 2 : 0, this.Height));
 		}
 
+		/// <summary>A disposed combo disposes its open drop-down (left to the finalizer, its date buttons crash Mono's X11 driver).</summary>
+		protected override void Dispose(bool disposing)
+		{
+			if (disposing && this.dropDown != null)
+				this.dropDown.Dispose();
+			base.Dispose(disposing);
+		}
+
 		/// <summary>A pick in the drop-down (a day, a week's number or a month's header) makes the date the first of the days the
 		/// DateSelectionType selects (none with None); a read-only combo keeps its date. AutoCloseUp closes the drop-down.</summary>
 		private void PickDays(DateTime first, DateTime last)

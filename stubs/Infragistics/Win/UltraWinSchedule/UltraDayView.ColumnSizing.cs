@@ -30,8 +30,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 			if (!this.AllowColumnResizingResolved || point.Y < 0 || point.Y >= HeaderHeight || point.X <= DescriptorWidth + 3)
 				return false;
-			int width = this.ColumnWidth, edge = (point.X - DescriptorWidth + 3) % width;
-			return edge <= 6 && (point.X - DescriptorWidth + 3) / width <= this.Columns().Count;
+			int offset = point.X - DescriptorWidth + 3, width = this.ColumnWidth;
+			return offset % width <= 6 && offset / width <= this.Columns().Count;
 		}
 
 		/// <summary>A press on a column's border starts a resize; true where it did.</summary>

@@ -1,5 +1,5 @@
-// Stand-in for the vendor control library (not its code): the tab control's key mappings: Left/Right, Up/Down and PageUp/PageDown,
-// with or without Ctrl, (and Ctrl+Shift+Tab/Ctrl+Tab) select the previous and next tab (across tab rows), Home and End the first and last.
+// Stand-in for the vendor control library (not its code): the tab control's key mappings: Left/Right, Up/Down, PageUp/PageDown
+// with or without Ctrl (and Ctrl+Shift+Tab/Ctrl+Tab) select the previous and next tab (across tab rows), Home and End the first and last.
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinTabControl
