@@ -16,7 +16,8 @@ packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //'
 runner="$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
 mapfile -t assemblies < <(ls tests/bin/*/*.Tests.dll)
 rm -f tests/bin/results-*.xml
-# The assemblies run in twelve runner calls of one to four minutes, each limited to seven. Mono can deadlock or crash
+# The assemblies run in twelve runner calls of one to four minutes, each limited to seven (the limit is put on mono itself,
+# which a hang in its crash report can keep past a TERM: it is killed 30 s later). Mono can deadlock or crash
 # while a runner unloads an assembly (a runtime fault, not a test's): a call that ends without writing
 # its results is run once more; a call that wrote them (failed tests included) is never run again.
 chunks=12 per=$(( (${#assemblies[@]} + chunks - 1) / chunks ))
@@ -24,7 +25,7 @@ for ((c = 0; c < chunks; c++)); do
   part=("${assemblies[@]:c*per:per}")
   [ ${#part[@]} -gt 0 ] || continue
   for try in 1 2; do
-    timeout -k 30 420 xvfb-run -a -s "-screen 0 1280x1024x24 -maxclients 1024" mono "$runner" "${part[@]}" -noshadow -parallel none -xml tests/bin/results-$c.xml || true
+    xvfb-run -a -s "-screen 0 1280x1024x24 -maxclients 1024" timeout -k 30 420 mono "$runner" "${part[@]}" -noshadow -parallel none -xml tests/bin/results-$c.xml || true
     [ -s tests/bin/results-$c.xml ] && break
     echo "== runner call $((c + 1)) of $chunks ended without results (try $try)"
   done

@@ -609,15 +609,15 @@ namespace AppointmentDialog2007_CS
                     case RecurrenceEditTypeDialogResult.Cancel:
                         return;
                     case RecurrenceEditTypeDialogResult.Occurrence:
+                        // For this choice the occurrence stays the edited appointment, but the
+                        // root's recurrence is taken over.
+                        this.recurrence = this.initialAppointment.RecurringAppointmentRoot.Recurrence;
+                        break;
+                    case RecurrenceEditTypeDialogResult.Series:
                         // For this choice the dialog switches to the series root and edits it,
                         // together with the root's own recurrence.
                         this.initialAppointment = this.initialAppointment.RecurringAppointmentRoot;
                         this.recurrence = this.initialAppointment.Recurrence;
-                        break;
-                    case RecurrenceEditTypeDialogResult.Series:
-                        // For this choice the occurrence stays the edited appointment, but the
-                        // root's recurrence is taken over.
-                        this.recurrence = this.initialAppointment.RecurringAppointmentRoot.Recurrence;
                         break;
                 }
             }
@@ -2129,15 +2129,6 @@ namespace AppointmentDialog2007_CS
 								return;
 							case RecurrenceEditTypeDialogResult.Occurrence:
 
-								// Simply remove the root appointment
-								//
-								this.calendarInfo.Appointments.Remove(this.initialAppointment.RecurringAppointmentRoot);
-
-								this.modified = false;
-								this.Close();
-								return;
-							case RecurrenceEditTypeDialogResult.Series:
-
 								dialogResult = MessageBox.Show( this, AppointmentDialogResources.MsgConfirmDelete, AppointmentDialogResources.AppTitle, MessageBoxButtons.YesNo );
 
 								// Yes, delete it
@@ -2149,6 +2140,15 @@ namespace AppointmentDialog2007_CS
 									return;
 								}
 								break;
+							case RecurrenceEditTypeDialogResult.Series:
+
+								// Simply remove the root appointment
+								//
+								this.calendarInfo.Appointments.Remove(this.initialAppointment.RecurringAppointmentRoot);
+
+								this.modified = false;
+								this.Close();
+								return;
 						}
 					}
 					else 

@@ -17,8 +17,8 @@ namespace AppointmentGrouping.Tests
             typeof(Control).GetMethod(handler, BindingFlags.Instance | BindingFlags.NonPublic).Invoke(control, new object[] { new MouseEventArgs(MouseButtons.Left, 1, x, y, 0) });
         }
 
-        [Fact]
-        public void SettingsSetThroughTheWrapper_ChangeTheDaysGroupsAndColumnsInView()
+        /// <summary>Shows on the form an 800x500 day view of owners A and B over three days; returns 005's wrapper on it.</summary>
+        internal static UltraDayViewAppointmentGroupingProperties ShowDayView(Form form)
         {
             UltraCalendarInfo info = new UltraCalendarInfo();
             info.Owners.Add("a", "A");
@@ -26,13 +26,22 @@ namespace AppointmentGrouping.Tests
             info.Owners.UnassignedOwner.Visible = false;
             info.SelectedDateRanges.Add(new DateTime(2026, 3, 2), new DateTime(2026, 3, 4));
             UltraDayView dayView = new UltraDayView { CalendarInfo = info, Dock = DockStyle.Fill };
-            Form form = new Form { ClientSize = new Size(800, 500) };
+            form.ClientSize = new Size(800, 500);
             form.Controls.Add(dayView);
             UltraDayViewAppointmentGroupingProperties properties = new UltraDayViewAppointmentGroupingProperties(dayView);
+            form.Show();
+            Application.DoEvents();
+            return properties;
+        }
+
+        [Fact]
+        public void SettingsSetThroughTheWrapper_ChangeTheDaysGroupsAndColumnsInView()
+        {
+            Form form = new Form();
             try
             {
-                form.Show();
-                Application.DoEvents();
+                UltraDayViewAppointmentGroupingProperties properties = ShowDayView(form);
+                UltraDayView dayView = (UltraDayView)form.Controls[0];
                 Assert.Equal(6, properties.LogicalColumnCount);
                 bool redrawn = false;
                 dayView.Invalidated += (s, e) => redrawn = true;

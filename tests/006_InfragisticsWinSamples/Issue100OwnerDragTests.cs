@@ -27,6 +27,9 @@ namespace InfragisticsWinSamples006.Tests
                 form.Show();
                 var view = (UltraDayView)typeof(frmMain).GetField("ultraDayView1", Instance).GetValue(form);
                 Appointment appointment = view.CalendarInfo.Appointments.Cast<Appointment>().Single(a => a.OwnerKey == "Bill");
+                // Its times follow the clock, so it is set to 10:00, where the view shows it at any hour.
+                appointment.StartDateTime = appointment.StartDateTime.Date.AddHours(10);
+                appointment.EndDateTime = appointment.StartDateTime.AddMinutes(30);
                 var bounds = (Rectangle)typeof(ControlWithActivityBase).GetMethod("AppointmentBounds", Instance).Invoke(view, new object[] { appointment });
                 Point from = new Point(bounds.X + 10, bounds.Y + 2), to = new Point(from.X + view.ClientSize.Width / 2, from.Y);
                 Mouse(view, "OnMouseDown", from, MouseButtons.Left);

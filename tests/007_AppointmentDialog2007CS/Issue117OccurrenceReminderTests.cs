@@ -31,23 +31,35 @@ namespace AppointmentDialog2007CS.Tests
             this.app.Show();
             UltraDayView dayView = (UltraDayView)this.app.Controls.Find("ultraDayView1", true).Single();
             Appointment appointment = dayView.CalendarInfo.Appointments[0];
-            // The recurrence dialog is accepted as it opens (Daily, every day); the sample opens the occurrence itself on "Open the series".
+            AppointmentDialog2007 occurrenceDialog = OpenOccurrence(dayView, dialog => ReminderTool(dialog).SelectedIndex = 4);
+            Assert.Same(appointment, Initial(occurrenceDialog).RecurringAppointmentRoot);
+            Assert.Equal(4, ReminderTool(occurrenceDialog).SelectedIndex);
+        }
+
+        internal static Appointment Initial(AppointmentDialog2007 dialog)
+        {
+            return (Appointment)typeof(AppointmentDialog2007).GetField("initialAppointment", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(dialog);
+        }
+
+        /// <summary>Makes the view's first appointment daily (after setUp on its dialog), saves it, and opens today's occurrence from the view.</summary>
+        internal static AppointmentDialog2007 OpenOccurrence(UltraDayView dayView, Action<AppointmentDialog2007> setUp)
+        {
+            // The recurrence dialog is accepted as it opens (Daily, every day); the occurrence is opened by "Open this occurrence".
             Timer answer = new Timer { Interval = 50 };
             answer.Tick += (s, e) =>
             {
                 Form asking = Application.OpenForms.Cast<Form>().FirstOrDefault(f => f is RecurrenceDialog2007 || f is RecurrenceEditTypeDialog);
                 if (asking != null)
-                    Descendants(asking).OfType<Button>().First(b => b.Name == "OK" || b.Text == "Open the series").PerformClick();
+                    Descendants(asking).OfType<Button>().First(b => b.Name == "OK" || b.Text == "Open this occurrence").PerformClick();
             };
             answer.Start();
             try
             {
-                dayView.CalendarInfo.DisplayAppointmentDialog(appointment);
+                dayView.CalendarInfo.DisplayAppointmentDialog(dayView.CalendarInfo.Appointments[0]);
                 AppointmentDialog2007 dialog = Application.OpenForms.OfType<AppointmentDialog2007>().Single();
-                ReminderTool(dialog).SelectedIndex = 4;
+                setUp(dialog);
                 AppointmentDialog2007Tests.Click(dialog, "Event_Options_Recurrence");
                 AppointmentDialog2007Tests.Click(dialog, "Event_Actions_Save");
-                Assert.NotNull(appointment.Recurrence);
 
                 int x = dayView.ClientSize.Width / 2;
                 int y = Enumerable.Range(0, dayView.ClientSize.Height).First(py => dayView.DateTimeFromPoint(new System.Drawing.Point(x, py)) > DateTime.Today.AddHours(9));
@@ -57,10 +69,7 @@ namespace AppointmentDialog2007CS.Tests
             {
                 answer.Dispose();
             }
-
-            AppointmentDialog2007 occurrenceDialog = Application.OpenForms.OfType<AppointmentDialog2007>().Single();
-            Assert.Same(appointment, ((Appointment)typeof(AppointmentDialog2007).GetField("initialAppointment", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(occurrenceDialog)).RecurringAppointmentRoot);
-            Assert.Equal(4, ReminderTool(occurrenceDialog).SelectedIndex);
+            return Application.OpenForms.OfType<AppointmentDialog2007>().Single();
         }
 
         private static System.Collections.Generic.IEnumerable<Control> Descendants(Control parent)

@@ -18,7 +18,7 @@ Public Class FrmMainTests
         Return data
     End Function
 
-    Private Shared Sub Run(test As Action(Of frmMain))
+    Friend Shared Sub Run(test As Action(Of frmMain))
         Dim form As New frmMain()
         Try
             GetType(frmMain).GetField("_employeesDataSet", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(form, Employees())

@@ -52,9 +52,9 @@ Public Class SampleFormTests
             End Sub)
     End Sub
 
-    ''' <summary>A press (right button: no item click) at the height selects the group whose header is there.</summary>
+    ''' <summary>A left press at the height selects the group whose header is there.</summary>
     Private Shared Sub Press(bar As UltraExplorerBar, y As Integer)
-        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(bar, New Object() {New MouseEventArgs(MouseButtons.Right, 1, 20, y, 0)})
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(bar, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 20, y, 0)})
     End Sub
 
     <Fact>

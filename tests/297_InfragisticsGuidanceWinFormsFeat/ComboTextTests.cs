@@ -4,7 +4,9 @@ using System.Reflection;
 using System.Windows.Forms;
 using Infragistics.Guidance.WinForms.FeatureBrowser.Domain;
 using Infragistics.Guidance.WinForms.FeatureBrowser.UI;
+using Infragistics.Win.UltraWinExplorerBar;
 using Infragistics.Win.UltraWinGrid;
+using Infragistics.Win.UltraWinTree;
 using Xunit;
 
 namespace FeatureBrowser.Tests
@@ -59,6 +61,10 @@ namespace FeatureBrowser.Tests
             Assert.NotNull(picked);
             Assert.Equal(string.Empty, combo.Text);
             Assert.False(combo.IsDroppedDown);
+            // A worker brings the picked sample's node into view until it shows (its last BringIntoView runs here).
+            UltraExplorerBar explorer = (UltraExplorerBar)typeof(MainForm).GetField("categoryExplorer", Any).GetValue(this.form);
+            while (!((UltraTree)explorer.Groups[0].Container.Controls[0]).Nodes[0].Nodes[0].IsInView)
+                Application.DoEvents();
 
             combo.Text = "Scrol";
             Assert.Equal(2, asked);

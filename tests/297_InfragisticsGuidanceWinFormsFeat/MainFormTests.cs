@@ -159,6 +159,9 @@ namespace FeatureBrowser.Tests
             Assert.True(this.Explorer.Groups[1].Selected);
             Assert.True(this.TreeOf(1).Nodes[0].Nodes[0].Selected);
             Assert.Equal("Basics > Node Styles", this.Field<UltraLabel>("selectedItemName").Text);
+            // A worker brings the sample's node into view until it shows (its last BringIntoView runs here).
+            while (!this.TreeOf(1).Nodes[0].Nodes[0].IsInView)
+                Application.DoEvents();
         }
 
         [Fact]

@@ -11,7 +11,7 @@ using Xunit;
 
 public class Issue112CalendarSettingsTests
 {
-	private static T Field<T>(object owner, string name)
+	internal static T Field<T>(object owner, string name)
 	{
 		return (T)owner.GetType().GetField(name, BindingFlags.Instance | BindingFlags.NonPublic).GetValue(owner);
 	}

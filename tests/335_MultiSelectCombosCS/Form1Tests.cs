@@ -17,7 +17,7 @@ namespace MultiSelectCombosCS.Tests
 {
     public class Form1Tests
     {
-        static void Run(Action<Form1> check)
+        internal static void Run(Action<Form1> check)
         {
             Form1 form = new Form1();
             try
@@ -31,7 +31,7 @@ namespace MultiSelectCombosCS.Tests
             }
         }
 
-        static T Find<T>(Form form, string name) where T : Control
+        internal static T Find<T>(Form form, string name) where T : Control
         {
             return (T)form.Controls.Find(name, true).Single();
         }

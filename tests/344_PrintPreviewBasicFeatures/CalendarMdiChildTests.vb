@@ -7,7 +7,7 @@ Imports Xunit
 
 Public Class CalendarMdiChildTests
 
-    Private Shared Function Member(Of T)(ByVal form As Object, ByVal name As String) As T
+    Friend Shared Function Member(Of T)(ByVal form As Object, ByVal name As String) As T
         Return CType(form.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form, Nothing), T)
     End Function
 

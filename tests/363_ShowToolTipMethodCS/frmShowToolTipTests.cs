@@ -16,9 +16,12 @@ namespace ShowToolTip_Method_CS.Tests
             return (T)typeof(frmShowToolTip).GetField(name, BindingFlags.Instance | BindingFlags.NonPublic).GetValue(form);
         }
 
-        private static void Hover(Control label)
+        /// <summary>Hovers the label; where the screen's pointer already lies over it, its tip shows once the initial delay has passed, which is waited for.</summary>
+        private static void Hover(Control label, UltraToolTipManager manager)
         {
             typeof(Control).GetMethod("OnMouseHover", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(label, new object[] { EventArgs.Empty });
+            for (DateTime end = DateTime.Now.AddSeconds(5); !manager.IsToolTipVisible() && DateTime.Now < end; )
+                Application.DoEvents();
         }
 
         private static void Run(Action<frmShowToolTip, UltraToolTipManager> test)
@@ -80,7 +83,7 @@ namespace ShowToolTip_Method_CS.Tests
             Run((form, manager) =>
             {
                 Assert.False(manager.IsToolTipVisible());
-                Hover(Field<UltraLabel>(form, "lblShowToolTip" + index));
+                Hover(Field<UltraLabel>(form, "lblShowToolTip" + index), manager);
                 Assert.True(manager.IsToolTipVisible());
             });
         }
@@ -91,7 +94,7 @@ namespace ShowToolTip_Method_CS.Tests
             Run((form, manager) =>
             {
                 UltraToolTipManager instructions = Field<UltraToolTipManager>(form, "ultraToolTipManagerInstructions");
-                Hover(Field<UltraLabel>(form, "lblInstructions"));
+                Hover(Field<UltraLabel>(form, "lblInstructions"), instructions);
                 Assert.True(instructions.IsToolTipVisible());
                 Assert.False(manager.IsToolTipVisible());
             });

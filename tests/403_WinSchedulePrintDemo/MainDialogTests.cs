@@ -33,7 +33,7 @@ namespace WinSchedulePrintDemo.Tests
             typeof(MainDialog).GetMethod("tbMain_ToolClick", Flags).Invoke(form, new object[] { manager, new ToolClickEventArgs(tool) });
         }
 
-        private static void Run(Action<MainDialog, CalendarInfoDialog> test)
+        internal static void Run(Action<MainDialog, CalendarInfoDialog> test)
         {
             MainDialog form = new MainDialog();
             try

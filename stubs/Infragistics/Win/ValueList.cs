@@ -147,11 +147,15 @@ namespace Infragistics.Win
 				if (this.owner != null)
 					this.owner.OnSelectionChangeCommitted();
 			});
-			// The owner's control (its edit control where it has one) gets the keyboard back as the list closes: Mono gives it to no window once the drop-down's window has gone.
+			// The owner's control (its edit control where it has one) gets the keyboard back as the list closes: Mono gives it to no window once the drop-down's window has gone,
+			// and there a drop-down closed by Close (as a pick closes it) goes on taking every key (only its own Escape or an outside click lets go), so the closed one lets go first.
 			System.Windows.Forms.Control ownerControl = this.owner == null ? null : this.owner.EditControl ?? this.owner.Control;
 			drop.Closed += (s, e) =>
 			{
 				this.dropDown = null;
+				System.Reflection.PropertyInfo keyboardActive = typeof(System.Windows.Forms.ToolStrip).GetProperty("KeyboardActive", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
+				if (keyboardActive != null)
+					keyboardActive.SetValue(drop, false, null);
 				System.Windows.Forms.Form form = ownerControl == null || ownerControl.IsDisposed ? null : ownerControl.FindForm();
 				if (form != null)
 				{
@@ -187,6 +191,8 @@ namespace Infragistics.Win
 				drop.Close();
 			};
 			list.MouseClick += (s, e) => picked(list.IndexFromPoint(e.Location));
+			// Mono hands the keys to the open drop-down first, which would take the arrows and Enter for its own items: they go on to the list.
+			drop.PreviewKeyDown += (s, e) => e.IsInputKey = true;
 			list.KeyDown += (s, e) =>
 			{
 				if (e.KeyCode == System.Windows.Forms.Keys.Enter)

@@ -61,7 +61,7 @@ namespace Infragistics.Win.DataVisualization
             return gradient != null && gradient.GradientStops.Count > 0 ? gradient.GradientStops[0].Color : fallback;
         }
 
-        /// <summary>Drawn plainly: the backing circle, the ranges as bands, a tick and label at each interval of the scale (a tenth of it where none is set) and the needle at the value.</summary>
+        /// <summary>Drawn plainly: the backing circle, the ranges as bands from their inner to their outer extents, a tick and label at each interval of the scale (a tenth of it where none is set) and the needle at the value.</summary>
         protected override void OnPaint(PaintEventArgs e)
         {
             base.OnPaint(e);
@@ -73,10 +73,11 @@ namespace Infragistics.Win.DataVisualization
                 g.DrawEllipse(pen, c.X - r, c.Y - r, 2 * r, 2 * r);
             foreach (RadialGaugeRange range in this.Ranges)
             {
-                float extent = (float)((range.OuterStartExtent + range.OuterEndExtent) / 2 * r);
-                if (extent <= 0)
+                float outer = (float)((range.OuterStartExtent + range.OuterEndExtent) / 2 * r), inner = (float)((range.InnerStartExtent + range.InnerEndExtent) / 2 * r);
+                float extent = (outer + inner) / 2;
+                if (outer <= inner)
                     continue;
-                using (Pen pen = new Pen(ColorOf(range.Brush, SystemColors.ControlLight), 8))
+                using (Pen pen = new Pen(ColorOf(range.Brush, SystemColors.ControlLight), outer - inner))
                     g.DrawArc(pen, c.X - extent, c.Y - extent, 2 * extent, 2 * extent, (float)this.AngleOf(range.StartValue), (float)(this.AngleOf(range.EndValue) - this.AngleOf(range.StartValue)));
             }
             double span = this.MaximumValue - this.MinimumValue;

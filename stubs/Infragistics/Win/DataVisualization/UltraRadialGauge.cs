@@ -78,7 +78,25 @@ namespace Infragistics.Win.DataVisualization
         /// <summary>Whether a dragged needle stays within the scale.</summary>
         public bool IsNeedleDraggingConstrained { get; set; }
 
-        public System.Collections.ObjectModel.Collection<RadialGaugeRange> Ranges { get; } = new System.Collections.ObjectModel.Collection<RadialGaugeRange>();
+        public System.Collections.ObjectModel.ObservableCollection<RadialGaugeRange> Ranges { get; } = new System.Collections.ObjectModel.ObservableCollection<RadialGaugeRange>();
+
+        /// <summary>The gauge redraws when a range is added or removed, or a range it holds changes.</summary>
+        public UltraRadialGauge()
+        {
+            this.Ranges.CollectionChanged += (sender, e) =>
+            {
+                foreach (RadialGaugeRange range in e.OldItems ?? new RadialGaugeRange[0])
+                    range.Changed -= this.OnRangeChanged;
+                foreach (RadialGaugeRange range in e.NewItems ?? new RadialGaugeRange[0])
+                    range.Changed += this.OnRangeChanged;
+                this.Invalidate();
+            };
+        }
+
+        private void OnRangeChanged(object sender, System.EventArgs e)
+        {
+            this.Invalidate();
+        }
 
         protected override Size DefaultSize
         {

@@ -26,8 +26,8 @@ namespace Infragistics.Win.Printing
 
 		/// <summary>
 		/// Prints the pages to images, as a preview does (no printer is needed): BeginPrint, then PrintPage on a white A4 page
-		/// (hundredths of an inch, one-inch margins) while pages follow, then EndPrint. With PrintRange SomePages only the
-		/// pages FromPage to ToPage are kept.
+		/// (hundredths of an inch, one-inch margins; on its side where DefaultPageSettings.Landscape) while pages follow, then EndPrint.
+		/// With PrintRange SomePages only the pages FromPage to ToPage are kept.
 		/// </summary>
 		internal List<Image> PrintToImages()
 		{
@@ -36,7 +36,7 @@ namespace Infragistics.Win.Printing
 			this.OnBeginPrint(args);
 			if (args.Cancel)
 				return pages;
-			Rectangle pageBounds = new Rectangle(0, 0, 827, 1169);
+			Rectangle pageBounds = this.Landscape ? new Rectangle(0, 0, 1169, 827) : new Rectangle(0, 0, 827, 1169);
 			Rectangle marginBounds = new Rectangle(100, 100, pageBounds.Width - 200, pageBounds.Height - 200);
 			bool someOnly = this.PrinterSettings.PrintRange == PrintRange.SomePages;
 			bool more = true;
@@ -57,6 +57,23 @@ namespace Infragistics.Win.Printing
 			}
 			this.OnEndPrint(new PrintEventArgs());
 			return pages;
+		}
+
+		/// <summary>DefaultPageSettings.Landscape; Mono's getter throws where no printer is installed, so there the value its setter kept is read.</summary>
+		private bool Landscape
+		{
+			get
+			{
+				try
+				{
+					return this.DefaultPageSettings.Landscape;
+				}
+				catch (InvalidPrinterException)
+				{
+					System.Reflection.FieldInfo kept = typeof(PageSettings).GetField("landscape", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
+					return kept != null && true.Equals(kept.GetValue(this.DefaultPageSettings));
+				}
+			}
 		}
 	}
 }

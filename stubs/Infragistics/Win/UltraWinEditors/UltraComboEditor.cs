@@ -205,15 +205,18 @@ namespace Infragistics.Win.UltraWinEditors
 			get { return this.CheckedListSettings.CheckBoxStyle != CheckStyle.None; }
 		}
 
-		/// <summary>While the checks make the value, the text lists the checked items' texts, joined by the list separator.</summary>
+		/// <summary>While the checks make the value, the text lists the checked items' texts, joined by the list separator
+		/// (also where the items are checked from code with the check boxes hidden, as 335's Check All does).</summary>
 		private void ShowCheckedText()
 		{
-			if (this.ShowsCheckBoxes && this.CheckedListSettings.EditorValueSource == EditorWithComboValueSource.CheckedItems)
+			if (this.CheckedListSettings.EditorValueSource == EditorWithComboValueSource.CheckedItems)
 			{
 				System.Collections.Generic.List<string> texts = new System.Collections.Generic.List<string>();
 				foreach (ValueListItem item in this.CheckedItems)
 					texts.Add(item.DisplayText);
+				this.syncing = true;
 				base.Text = string.Join(this.CheckedListSettings.ListSeparatorResolved, texts);
+				this.syncing = false;
 			}
 		}
 

@@ -133,7 +133,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 				this.GroupExitedEditMode(this, new GroupEventArgs(group));
 		}
 
-		/// <summary>The item or group header pressed with the left button (a drag may start from it), where, and whether it is being dragged.</summary>
+		/// <summary>The item or group header pressed with the left button (a drag may start from it), where the last press of any button was, and whether it is being dragged.</summary>
 		private UltraExplorerBarItem pressedItem;
 		private UltraExplorerBarGroup pressedGroup;
 		private Point pressPoint;
@@ -147,7 +147,6 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		{
 			this.pressedItem = item;
 			this.pressedGroup = group;
-			this.pressPoint = e.Location;
 			this.dragging = false;
 			this.dropGroup = null;
 		}

@@ -87,7 +87,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		}
 
 		/// <summary>A right-click raises ContextMenuInitializing; unless it is cancelled, and while ShowDefaultContextMenu is on, the default menu shows
-		/// for the item or group header under the pointer where AllowEdit lets its text be edited: Rename, which edits it in place.</summary>
+		/// for the item or group header the press was on where AllowEdit lets its text be edited: Rename, which edits it in place.</summary>
 		private void OnRightClick(MouseEventArgs e)
 		{
 			CancelableContextMenuInitializingEventArgs args = new CancelableContextMenuInitializingEventArgs();
@@ -95,8 +95,8 @@ namespace Infragistics.Win.UltraWinExplorerBar
 				this.ContextMenuInitializing(this, args);
 			if (args.Cancel || !this.ShowDefaultContextMenu)
 				return;
-			UltraExplorerBarItem item = this.ItemAt(e.Location);
-			UltraExplorerBarGroup group = item == null ? this.HeaderAt(e.Location) : null;
+			UltraExplorerBarItem item = this.ItemAt(this.pressPoint);
+			UltraExplorerBarGroup group = item == null ? this.HeaderAt(this.pressPoint) : null;
 			if (item == null ? group == null || !this.AllowsEdit(group) : !this.AllowsEdit(item))
 				return;
 			ContextMenuStrip menu = new ContextMenuStrip();

@@ -535,12 +535,14 @@ namespace Infragistics.Win.UltraWinExplorerBar
 				this.Focus();
 			if (e.Button == MouseButtons.Left && this.OnNavigationOverflowPressed(e.Location))
 				return;
+			this.pressPoint = e.Location;
 			UltraExplorerBarGroup header = this.HeaderAt(e.Location);
 			if (header != null)
 			{
-				if (this.IsExplorerBarStyle)
+				// Only a left press expands or selects the group: a right press leaves them alone, and its release opens the menu for the header pressed (OnRightClick).
+				if (e.Button == MouseButtons.Left && this.IsExplorerBarStyle)
 					this.ToggleExpanded(header);
-				else
+				else if (e.Button == MouseButtons.Left)
 					this.SelectedGroup = header;
 				this.OnHeaderPressed(header, e);
 				return;

@@ -16,5 +16,11 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			get { return this.Cell; }
 		}
+
+		/// <summary>A cell's element also gives its column and its row as contexts.</summary>
+		internal override object GetOwnContext(System.Type type)
+		{
+			return base.GetOwnContext(type) ?? (type.IsInstanceOfType(this.Cell.Column) ? (object)this.Cell.Column : type.IsInstanceOfType(this.Cell.Row) ? this.Cell.Row : null);
+		}
 	}
 }

@@ -5,9 +5,12 @@ namespace Infragistics.Win.UltraWinGrid
 {
 	public class RowScrollRegion
 	{
-		/// <summary>Brings the row into view (the stand-in grid keeps its scroll position).</summary>
+		/// <summary>Brings the row into view: the grid scrolls so the row's lines show.</summary>
 		public void ScrollRowIntoView(UltraGridRow row)
 		{
+			UltraGrid grid = this.Layout == null ? null : this.Layout.Grid;
+			if (grid != null && row != null)
+				grid.ScrollRowIntoView(row);
 		}
 
 		public UltraGridLayout Layout { get; internal set; }

@@ -31,6 +31,12 @@ namespace Infragistics.Win.UltraWinGrid
 			return this.headers.Count - 1;
 		}
 
+		internal void Remove(ColumnHeader header)
+		{
+			if (this.headers.Remove(header))
+				this.grid.OnAfterSelectChange(new AfterSelectChangeEventArgs(typeof(ColumnHeader)));
+		}
+
 		/// <summary>Empties the selection without an event (the grid does this before it selects something else).</summary>
 		internal void Reset()
 		{

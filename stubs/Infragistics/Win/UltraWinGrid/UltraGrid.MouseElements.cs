@@ -221,10 +221,10 @@ namespace Infragistics.Win.UltraWinGrid
 			public UltraGridRow Row { get; private set; }
 		}
 
-		/// <summary>Adds the row's preview line where its band shows previews.</summary>
+		/// <summary>Adds the row's preview line where its band shows previews (a group-by row shows its description on its own line only).</summary>
 		private static void AddAutoPreviewLine(UltraGridRow row, List<object> lines)
 		{
-			if (row.Band.AutoPreviewEnabled)
+			if (row.Band.AutoPreviewEnabled && !row.IsGroupByRow)
 				lines.Add(new AutoPreviewLine(row));
 		}
 

@@ -162,7 +162,7 @@ namespace Infragistics.Win.UltraWinGrid
 			return allow != AllowRowSummaries.Default && allow != AllowRowSummaries.False;
 		}
 
-		/// <summary>A left press on a column header: on its summary button raises BeforeSummaryDialog and, unless cancelled, shows the summary dialog; else selects the column where the layout selects single columns (raising BeforeSelectChange, whose cancel keeps the selection, then AfterSelectChange).</summary>
+		/// <summary>A left press on a column header: on its summary button raises BeforeSummaryDialog and, unless cancelled, shows the summary dialog; else selects the column as SelectTypeCol allows (UltraGrid.ColumnSelection.cs).</summary>
 		private void OnHeaderMouseDown(Point point)
 		{
 			foreach (KeyValuePair<HeaderBase, Rectangle> bounds in this.GetHeaderBounds())
@@ -184,13 +184,8 @@ namespace Infragistics.Win.UltraWinGrid
 					this.ShowFilterDropDown(header.Column, bounds.Value);
 				else if (this.GetHeaderClickAction(header.Band) == HeaderClickAction.SortSingle || this.GetHeaderClickAction(header.Band) == HeaderClickAction.SortMulti || this.SortsExternally(header.Band))
 					this.SortByHeader(header.Column, (Control.ModifierKeys & Keys.Control) != 0);
-				else if (this.displayLayout.Override.SelectTypeCol == SelectType.Single && !(this.selected.Columns.Count == 1 && this.selected.Columns[0] == header)
-					&& !this.OnBeforeSelectChange(new BeforeSelectChangeEventArgs(typeof(ColumnHeader))))
-				{
-					this.selected.Cells.Reset();
-					this.selected.Columns.Reset();
-					this.selected.Columns.Add(header);
-				}
+				else
+					this.SelectColumnByClick(header, Control.ModifierKeys);
 				this.Invalidate();
 				return;
 			}
@@ -1154,7 +1149,8 @@ namespace Infragistics.Win.UltraWinGrid
 			AllowAddNew addNew = this.GetAllowAddNew(rows.Band);
 			bool addRow = rows.List != null && addNew != AllowAddNew.No && addNew != AllowAddNew.Yes;
 			bool addRowOnTop = addNew == AllowAddNew.FixedAddRowOnTop || addNew == AllowAddNew.TemplateOnTop || addNew == AllowAddNew.TemplateOnTopWithTabRepeat;
-			if ((rows.Count == 0 && !addRow) || rows.Band.HiddenResolved)
+			// An empty top band still shows its headers above the empty area; other empty bands show nothing.
+			if ((rows.Count == 0 && !addRow && (rows != this.rows || rows.Band == null || rows.Band.Columns.Count == 0)) || rows.Band.HiddenResolved)
 				return;
 			// The band header shows above a card area as above the column headers.
 			this.AddBandHeaderLine(rows, lines);
@@ -1741,7 +1737,8 @@ namespace Infragistics.Win.UltraWinGrid
 					}
 					if (this.AddMergedCell(lines, i, bounds.Key, cellBounds))
 						continue;
-					bool highlighted = rowActive || this.selected.Cells.Contains(cell);
+					// A column selected by its header highlights its cells.
+					bool highlighted = rowActive || this.selected.Cells.Contains(cell) || this.selected.Columns.Contains(bounds.Key.Header);
 					// The column's value-based appearance for the cell's back and text colours (a highlighted cell takes neither).
 					Appearance valueAppearance = highlighted ? null : ValueBasedAppearance(cell);
 					// The cell's own appearance's BackColorAlpha and ForegroundAlpha fade its back colour and text (blinking, pulsing).
@@ -2065,6 +2062,9 @@ namespace Infragistics.Win.UltraWinGrid
 				UltraGridCell anchor = this.activeCell;
 				this.ActiveRow = cell.Row;
 				this.ActiveCell = cell;
+				// A plain press on a cell drops the columns selected by their headers.
+				if (this.selected.Columns.Count > 0 && (Control.ModifierKeys & (Keys.Control | Keys.Shift)) == 0)
+					this.selected.Columns.Clear();
 				BeforeSelectChangeEventArgs before = new BeforeSelectChangeEventArgs(typeof(UltraGridCell));
 				bool cellRange = (Control.ModifierKeys & Keys.Shift) != 0 && anchor != null && anchor.Band == cell.Band && this.SelectsCellsByClick(cell.Column);
 				if (cellRange && !this.OnBeforeSelectChange(before))
@@ -3091,7 +3091,7 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		/// <summary>Scrolls the shown grid so the row's line is in view (not while the grid is laid out yet or hidden).</summary>
-		private void ScrollRowIntoView(UltraGridRow row)
+		internal void ScrollRowIntoView(UltraGridRow row)
 		{
 			if (!this.IsHandleCreated || !this.Visible || this.ClientSize.Height < 2 * this.LineHeight)
 				return;

@@ -167,7 +167,17 @@ namespace Infragistics.Win.UltraWinGrid
 		bool Infragistics.Shared.ISelectableItem.IsSelected { get { return this.Selected; } }
 		bool Infragistics.Shared.ISelectableItem.IsTabStop { get { return true; } }
 
-		public Appearance Appearance { get { return this.appearance ?? (this.appearance = new Appearance()); } set { this.appearance = value; } }
+		/// <summary>A change of the cell's appearance redraws its grid.</summary>
+		public Appearance Appearance
+		{
+			get { return this.appearance ?? (this.Appearance = new Appearance()); }
+			set
+			{
+				this.appearance = value;
+				if (value != null)
+					value.Changed += (sender, e) => { if (this.Row.Grid != null) this.Row.Grid.Invalidate(); };
+			}
+		}
 		private Appearance appearance;
 		public bool Hidden { get; set; }
 		public string ToolTipText { get; set; }

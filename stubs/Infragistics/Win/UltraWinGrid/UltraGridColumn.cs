@@ -184,7 +184,17 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.cellAppearance != null; }
 		}
 
-		public Appearance CellAppearance { get { return this.cellAppearance ?? (this.cellAppearance = new Appearance()); } set { this.cellAppearance = value; } }
+		/// <summary>A change of the column's cell appearance redraws its grid.</summary>
+		public Appearance CellAppearance
+		{
+			get { return this.cellAppearance ?? (this.CellAppearance = new Appearance()); }
+			set
+			{
+				this.cellAppearance = value;
+				if (value != null)
+					value.Changed += (sender, e) => this.InvalidateGrid();
+			}
+		}
 		private Appearance cellAppearance;
 		/// <summary>The editor set, else the column's resolved editor.</summary>
 		public EmbeddableEditorBase Editor { get { return this.editor ?? this.EditorResolved; } set { this.editor = value; } }

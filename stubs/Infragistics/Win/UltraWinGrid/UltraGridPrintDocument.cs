@@ -56,7 +56,7 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		/// <summary>A plain page: the page header in its appearance, the column captions, then the printed rows, a line each (a group-by row its description,
-		/// a row of a band showing previews its preview text under it), as many as fit; the shown columns in their shown order, as wide as on screen,
+		/// a row of a band showing previews its preview text under it), as many as fit, up to a row that StartsNewPrintedPage; the shown columns in their shown order, as wide as on screen,
 		/// narrowed in proportion where wider than FitWidthToPages pages (one where unset); each page across shows its part of that width.</summary>
 		protected override void OnPrintPage(PrintPageEventArgs e)
 		{
@@ -85,7 +85,7 @@ namespace Infragistics.Win.UltraWinGrid
 				{
 					UltraGridRow row = this.printedRows[next];
 					string preview = row.Band.AutoPreviewEnabled && !row.IsGroupByRow ? UltraGrid.AutoPreviewText(row) : string.Empty;
-					if (y + font.Height * (preview.Length > 0 ? 2 : 1) > bounds.Bottom)
+					if (y + font.Height * (preview.Length > 0 ? 2 : 1) > bounds.Bottom || (next > this.pageStart && row.StartsNewPrintedPage))
 						break;
 					next++;
 					if (row.IsGroupByRow)

@@ -360,7 +360,17 @@ namespace Infragistics.Win.UltraWinGrid
 			this.Expanded = false;
 		}
 
-		public Appearance Appearance { get { return this.appearance ?? (this.appearance = new Appearance()); } set { this.appearance = value; } }
+		/// <summary>A change of the row's appearance redraws its grid.</summary>
+		public Appearance Appearance
+		{
+			get { return this.appearance ?? (this.Appearance = new Appearance()); }
+			set
+			{
+				this.appearance = value;
+				if (value != null)
+					value.Changed += (sender, e) => { if (this.Grid != null) this.Grid.Invalidate(); };
+			}
+		}
 		private Appearance appearance;
 		/// <summary>The row's own spacing above it where set, else its band's, else the layout's override setting.</summary>
 		public int RowSpacingBeforeResolved { get { return this.ResolveSpacing(this.RowSpacingBefore, o => o.RowSpacingBefore); } }
@@ -439,7 +449,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private Appearance rowSelectorAppearance;
 		public Appearance PreviewAppearance { get { return this.previewAppearance ?? (this.previewAppearance = new Appearance()); } set { this.previewAppearance = value; } }
 		private Appearance previewAppearance;
-		/// <summary>Whether printing starts a new page at this row (kept).</summary>
+		/// <summary>Whether printing starts a new page at this row (UltraGridPrintDocument.OnPrintPage).</summary>
 		public bool StartsNewPrintedPage { get; set; }
 
 		/// <summary>Expands the row and all its descendant rows.</summary>

@@ -29,10 +29,19 @@ namespace Infragistics.Win.UltraWinSchedule
 			}
 		}
 
-		/// <summary>Whether the day is enabled and within its calendar's MinDate..MaxDate (the views grey the others and do not select them).</summary>
+		/// <summary>Whether the day is enabled, within its calendar's MinDate..MaxDate, and its day of the week, day of the month, week, week of the year
+		/// and month are enabled in its calendar (the views grey the others and do not select them).</summary>
 		internal bool EnabledResolved
 		{
-			get { return this.Enabled && (this.CalendarInfo == null || (this.Date >= this.CalendarInfo.MinDate.Date && this.Date <= this.CalendarInfo.MaxDate.Date)); }
+			get
+			{
+				UltraCalendarInfo info = this.CalendarInfo;
+				if (info == null)
+					return this.Enabled;
+				Week week = this.Week;
+				return this.Enabled && this.Date >= info.MinDate.Date && this.Date <= info.MaxDate.Date && this.DayOfWeek.Enabled && info.DaysOfMonth[this.Date.Day].Enabled
+					&& week.Enabled && info.WeeksOfYear[week.WeekNumber].Enabled && this.Month.Enabled;
+			}
 		}
 
 		private bool selected;
@@ -108,14 +117,15 @@ namespace Infragistics.Win.UltraWinSchedule
 			get { return this.CalendarInfo != null ? this.CalendarInfo.GetMonth(this.Date.Year, this.Date.Month) : new Month(this.Date.Year, this.Date.Month); }
 		}
 
-		/// <summary>The week holding the day (starting on the current culture's first day of the week).</summary>
+		/// <summary>The week holding the day (starting on its calendar's first day of the week, else the current culture's).</summary>
 		public Week Week
 		{
 			get
 			{
+				if (this.CalendarInfo != null)
+					return this.CalendarInfo.GetWeek(this.CalendarInfo.GetDateForFirstDayOfWeek(this.Date));
 				int back = ((int)this.Date.DayOfWeek - (int)System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek + 7) % 7;
-				DateTime first = this.Date.AddDays(-back);
-				return this.CalendarInfo != null ? this.CalendarInfo.GetWeek(first) : new Week(first);
+				return new Week(this.Date.AddDays(-back));
 			}
 		}
 	}

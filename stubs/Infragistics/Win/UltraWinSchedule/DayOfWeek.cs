@@ -18,7 +18,10 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 			return day.DayOfTheWeek;
 		}
-		public bool Enabled { get; set; } = true;
+		/// <summary>The calendar the day of the week belongs to, whose views a change of Enabled redraws.</summary>
+		internal UltraCalendarInfo CalendarInfo { get; set; }
+		private bool enabled = true;
+		public bool Enabled { get { return this.enabled; } set { this.enabled = value; if (this.CalendarInfo != null) this.CalendarInfo.OnViewChanged(); } }
 		public bool Visible { get; set; } = true;
 
 		/// <summary>Whether the day is a working day (Monday to Friday unless set).</summary>

@@ -5,6 +5,8 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public class DaysOfMonthCollection
 	{
+		/// <summary>The calendar the items are of (their Enabled changes redraw its views).</summary>
+		internal UltraCalendarInfo CalendarInfo { get; set; }
 		private readonly Dictionary<int, DayOfMonth> items = new Dictionary<int, DayOfMonth>();
 
 		/// <summary>The item (made on first use).</summary>
@@ -14,7 +16,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			{
 				DayOfMonth item;
 				if (!this.items.TryGetValue(dayNumber, out item))
-					this.items[dayNumber] = item = new DayOfMonth(dayNumber);
+					this.items[dayNumber] = item = new DayOfMonth(dayNumber) { CalendarInfo = this.CalendarInfo };
 				return item;
 			}
 		}

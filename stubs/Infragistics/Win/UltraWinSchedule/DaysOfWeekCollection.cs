@@ -5,6 +5,8 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public class DaysOfWeekCollection : IEnumerable<DayOfWeek>
 	{
+		/// <summary>The calendar the items are of (their Enabled changes redraw its views).</summary>
+		internal UltraCalendarInfo CalendarInfo { get; set; }
 		private readonly Dictionary<System.DayOfWeek, DayOfWeek> items = new Dictionary<System.DayOfWeek, DayOfWeek>();
 
 		/// <summary>The day of the week (made on first use).</summary>
@@ -14,7 +16,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			{
 				DayOfWeek item;
 				if (!this.items.TryGetValue(dayOfWeek, out item))
-					this.items[dayOfWeek] = item = new DayOfWeek(dayOfWeek);
+					this.items[dayOfWeek] = item = new DayOfWeek(dayOfWeek) { CalendarInfo = this.CalendarInfo };
 				return item;
 			}
 		}

@@ -26,6 +26,8 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		public UltraCalendarInfo()
 		{
+			// The day, week and month settings, made for this calendar so that their changes redraw its views.
+			this.Reset();
 			this.owners = new OwnersCollection(this);
 			this.appointments = new AppointmentsCollection(this);
 			this.selectedAppointments = new SelectedAppointmentsCollection(this);
@@ -677,11 +679,11 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 		public SelectType SelectTypeDay { get; set; }
 
-		private DaysOfWeekCollection daysOfWeek = new DaysOfWeekCollection();
-		private DaysOfMonthCollection daysOfMonth = new DaysOfMonthCollection();
-		private DaysOfYearCollection daysOfYear = new DaysOfYearCollection();
-		private WeeksOfYearCollection weeksOfYear = new WeeksOfYearCollection();
-		private MonthsOfYearCollection monthsOfYear = new MonthsOfYearCollection();
+		private DaysOfWeekCollection daysOfWeek;
+		private DaysOfMonthCollection daysOfMonth;
+		private DaysOfYearCollection daysOfYear;
+		private WeeksOfYearCollection weeksOfYear;
+		private MonthsOfYearCollection monthsOfYear;
 		private readonly System.Collections.Generic.Dictionary<System.DateTime, Day> days = new System.Collections.Generic.Dictionary<System.DateTime, Day>();
 		private readonly System.Collections.Generic.Dictionary<System.DateTime, Week> weeks = new System.Collections.Generic.Dictionary<System.DateTime, Week>();
 		private readonly System.Collections.Generic.Dictionary<int, Month> months = new System.Collections.Generic.Dictionary<int, Month>();
@@ -716,7 +718,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 			Month month;
 			if (!this.months.TryGetValue(yearNumber * 100 + monthNumber, out month))
-				this.months[yearNumber * 100 + monthNumber] = month = new Month(yearNumber, monthNumber);
+				this.months[yearNumber * 100 + monthNumber] = month = new Month(yearNumber, monthNumber) { CalendarInfo = this };
 			return month;
 		}
 
@@ -732,10 +734,10 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>Every day, week, month and year enabled again and the week settings back to their defaults.</summary>
 		public void Reset()
 		{
-			this.daysOfWeek = new DaysOfWeekCollection();
-			this.daysOfMonth = new DaysOfMonthCollection();
+			this.daysOfWeek = new DaysOfWeekCollection { CalendarInfo = this };
+			this.daysOfMonth = new DaysOfMonthCollection { CalendarInfo = this };
 			this.daysOfYear = new DaysOfYearCollection();
-			this.weeksOfYear = new WeeksOfYearCollection();
+			this.weeksOfYear = new WeeksOfYearCollection { CalendarInfo = this };
 			this.monthsOfYear = new MonthsOfYearCollection();
 			this.days.Clear();
 			this.weeks.Clear();

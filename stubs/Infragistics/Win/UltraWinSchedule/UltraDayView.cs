@@ -2,7 +2,7 @@
 namespace Infragistics.Win.UltraWinSchedule
 {
 	/// <summary>
-	/// The stand-in's InViewColumns holds no columns (so InViewColumnCount is 0); a "Resolved" setting is the one set,
+	/// The stand-in's InViewColumns holds no columns (InViewColumnCount counts the columns in view); a "Resolved" setting is the one set,
 	/// with Default counting as True.
 	/// </summary>
 	public partial class UltraDayView : ControlWithActivityBase, Infragistics.Shared.ISelectionManager
@@ -289,9 +289,10 @@ namespace Infragistics.Win.UltraWinSchedule
 			get { return this.inViewColumns; }
 		}
 
+		/// <summary>The columns in view (the days and owners shown side by side, without those scrolled out).</summary>
 		public int InViewColumnCount
 		{
-			get { return this.inViewColumns.Count; }
+			get { return this.Columns().Count; }
 		}
 
 		/// <summary>The owner groups (grouped by date: the dates) among the columns in view.</summary>

@@ -1,7 +1,7 @@
 // Stand-in for the vendor control library (not its code): the base of the month and week views, keeping their owner settings; drawn plainly as a grid of the weeks shown (the month view's VisibleWeeks, six where it is not set, from the week of the first of the current month; one, the current week, for the week view) under a row of day-of-week headers, each day listing its holidays, appointments and notes; owners shown separately each get such a grid side by side.
 namespace Infragistics.Win.UltraWinSchedule
 {
-	public abstract class UltraMonthViewSingleBase : ControlWithActivityBase
+	public abstract partial class UltraMonthViewSingleBase : ControlWithActivityBase
 	{
 		public int MaximumOwnersInView { get; set; }
 		private OwnerDisplayStyle ownerDisplayStyle;
@@ -167,17 +167,26 @@ namespace Infragistics.Win.UltraWinSchedule
 			return day == null ? (System.DateTime?)null : day.Date;
 		}
 
-		/// <summary>A click on a day (not on an appointment) makes it the calendar's active and selected day and takes the focus. A click in an
-		/// owner's area makes that owner the active one where MaximumOwnersInView is set (where it is not, an active owner would show alone).</summary>
+		/// <summary>A click on a day (not on an appointment nor its more-items indicator, which lists its activities) makes it the calendar's active and selected day and takes the focus. A click in an
+		/// owner's area makes that owner the active one where MaximumOwnersInView is set (where it is not, an active owner would show alone); one on an
+		/// owner button brings the previous or next owner into view.</summary>
 		protected override void OnMouseDown(System.Windows.Forms.MouseEventArgs e)
 		{
 			base.OnMouseDown(e);
 			this.Focus();
+			// A click on an owner button moves the owners in view by one.
+			int step = e.Button == System.Windows.Forms.MouseButtons.Left ? this.OwnerStepAt(e.Location) : 0;
+			if (step != 0)
+			{
+				this.firstOwnerInView += step;
+				this.Invalidate();
+				return;
+			}
 			Owner owner = e.Button == System.Windows.Forms.MouseButtons.Left && this.MaximumOwnersInView > 0 ? this.OwnerFromPoint(e.Location) : null;
 			if (owner != null)
 				this.ActiveOwner = owner;
 			Day day = e.Button == System.Windows.Forms.MouseButtons.Left && !this.InAppointmentGesture ? this.GetDayFromPoint(e.X, e.Y) : null;
-			if (day == null)
+			if (day == null || this.ShowMoreItems(e.Location))
 				return;
 			this.CalendarInfo.ClearSelectedDays(null);
 			this.CalendarInfo.GetDay(day.Date, true).Selected = true;
@@ -282,7 +291,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		/// <summary>The owners of the areas side by side: with OwnerDisplayStyle Separate, each visible owner has its own, at most MaximumOwnersInView
-		/// where it is set (from the first in view, moved just so far that the active owner is in view); where it is not set, the active owner's
+		/// where it is set (from the first in view, moved just so far that a newly active owner is in view); where it is not set, the active owner's
 		/// alone where one is set. Otherwise one area (null) holds all owners' activities.</summary>
 		private System.Collections.Generic.List<Owner> AreaOwners()
 		{
@@ -295,12 +304,16 @@ namespace Infragistics.Win.UltraWinSchedule
 				else
 					owners.AddRange(this.CalendarInfo.VisibleOwners);
 			}
+			this.ownerCount = owners.Count;
 			if (max > 0 && owners.Count > max)
 			{
 				int active = owners.IndexOf(this.ActiveOwner);
-				if (active >= 0)
+				if (active >= 0 && this.ActiveOwner != this.ownerBroughtIntoView)
+				{
 					this.firstOwnerInView = System.Math.Max(System.Math.Min(this.firstOwnerInView, active), active - max + 1);
-				this.firstOwnerInView = System.Math.Min(this.firstOwnerInView, owners.Count - max);
+					this.ownerBroughtIntoView = this.ActiveOwner;
+				}
+				this.firstOwnerInView = System.Math.Max(0, System.Math.Min(this.firstOwnerInView, owners.Count - max));
 				owners = owners.GetRange(this.firstOwnerInView, max);
 			}
 			if (owners.Count == 0)
@@ -318,10 +331,10 @@ namespace Infragistics.Win.UltraWinSchedule
 			get { return System.Math.Max(1, this.ClientSize.Width / this.AreaOwners().Count); }
 		}
 
-		/// <summary>The height of the owner's header over each area (none for one area of all owners).</summary>
+		/// <summary>The height of the owner's header over each area (none for one area of all owners; two lines under OwnerNavigationStyle TwoLine).</summary>
 		private int OwnerHeaderHeight
 		{
-			get { return this.AreaOwners()[0] != null && this.ShowOwnerHeaderResolved ? HeaderHeight : 0; }
+			get { return this.AreaOwners()[0] != null && this.ShowOwnerHeaderResolved ? HeaderHeight * (this.OwnerNavigationStyle == OwnerNavigationStyle.TwoLine ? 2 : 1) : 0; }
 		}
 
 		/// <summary>The owner of the area at the point (null where the owners are not shown separately).</summary>
@@ -386,7 +399,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			return owner == null || owner.Visible;
 		}
 
-		/// <summary>The activity listed at the point, or null.</summary>
+		/// <summary>The activity listed at the point, or null (also on the lines a cell leaves out and on its more-items indicator).</summary>
 		private object GetActivityFromPoint(int x, int y)
 		{
 			int row, column;
@@ -394,7 +407,7 @@ namespace Infragistics.Win.UltraWinSchedule
 				return null;
 			int line = (y - this.OwnerHeaderHeight - HeaderHeight - row * this.CellSize.Height) / LineHeight - 1;
 			System.Collections.Generic.List<object> activities = this.GetActivities(this.FirstShownDate.AddDays(row * 7 + column));
-			return line >= 0 && line < activities.Count ? activities[line] : null;
+			return line >= 0 && line < System.Math.Min(activities.Count, this.LinesShown) && this.MoreItemsAt(x, y) == null ? activities[line] : null;
 		}
 
 		public Appointment GetAppointmentFromPoint(int x, int y)
@@ -441,12 +454,13 @@ namespace Infragistics.Win.UltraWinSchedule
 			{
 				this.areaOwner = owners[area];
 				System.Drawing.Drawing2D.GraphicsState state = e.Graphics.Save();
-				e.Graphics.SetClip(new System.Drawing.Rectangle(area * width, 0, width, this.ClientSize.Height));
+				// Only within the region being repainted: text outside it would be drawn again over itself.
+				e.Graphics.IntersectClip(new System.Drawing.Rectangle(area * width, 0, width, this.ClientSize.Height));
 				e.Graphics.TranslateTransform(area * width, 0);
 				if (ownerHeader > 0)
 				{
-					System.Drawing.Rectangle header = new System.Drawing.Rectangle(0, 0, width, ownerHeader);
-					e.Graphics.FillRectangle(System.Drawing.SystemBrushes.Control, header);
+					System.Drawing.Rectangle header = new System.Drawing.Rectangle(0, 0, width, HeaderHeight);
+					e.Graphics.FillRectangle(System.Drawing.SystemBrushes.Control, 0, 0, width, ownerHeader);
 					e.Graphics.DrawRectangle(System.Drawing.SystemPens.ControlDark, 0, 0, width - 1, ownerHeader - 1);
 					System.Windows.Forms.TextRenderer.DrawText(e.Graphics, string.IsNullOrEmpty(this.areaOwner.Name) ? this.areaOwner.Key : this.areaOwner.Name, this.Font, header, this.ForeColor, System.Windows.Forms.TextFormatFlags.HorizontalCenter | System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.EndEllipsis);
 					e.Graphics.TranslateTransform(0, ownerHeader);
@@ -454,6 +468,8 @@ namespace Infragistics.Win.UltraWinSchedule
 				this.PaintArea(e.Graphics);
 				e.Graphics.Restore(state);
 			}
+			if (ownerHeader > 0)
+				this.PaintOwnerButtons(e.Graphics, owners.Count);
 		}
 
 		/// <summary>Draws the day-of-week headers and the weeks of the area of the owner being drawn, from its top left.</summary>
@@ -505,14 +521,14 @@ namespace Infragistics.Win.UltraWinSchedule
 					AppearanceData dayLook = new AppearanceData(), numberLook = new AppearanceData();
 					if (this.FilterDraw(day, g, DrawPhase.BeforeDrawElement, ref dayLook))
 						continue;
-					// The looks' day appearances, the general first (the alternate month's in the month view, then today's, a day with activity's and the active day's over them),
+					// The looks' day appearances, the general first (in the month view every second month's from the current one takes the alternate month's, then today's, a day with activity's and the active day's over them),
 					// then the draw filter's colour; the last fore colour set draws the day number.
 					DayLook dateLook = look.GetDayLook(date, true);
 					System.Collections.Generic.List<object> activities = this.GetActivities(date);
 					bool active = this.CalendarInfo.ActiveDay != null && this.CalendarInfo.ActiveDay.Date == date;
 					bool daySelected = active || System.Linq.Enumerable.Any(this.CalendarInfo.SelectedDateRanges, range => range.StartDate <= date && date <= range.EndDate);
 					System.Collections.Generic.List<AppearanceBase> dayAppearances = new System.Collections.Generic.List<AppearanceBase>(look.DayAppearances(date, week));
-					if (this is UltraMonthViewSingle && date.Month % 2 == 0)
+					if (this is UltraMonthViewSingle && ((date.Year - System.DateTime.Today.Year) * 12 + date.Month - System.DateTime.Today.Month) % 2 != 0)
 						dayAppearances.Add(look.AlternateMonthDayAppearance);
 					if (date == System.DateTime.Today)
 						dayAppearances.Add(look.TodayAppearance);
@@ -539,7 +555,7 @@ namespace Infragistics.Win.UltraWinSchedule
 					for (int i = 0; i < activities.Count; i++)
 					{
 						object activity = activities[i];
-						string text = activity is Holiday ? ((Holiday)activity).Name : activity is Appointment ? ((Appointment)activity).Subject : ((Note)activity).Description;
+						string text = ActivityText(activity);
 						System.Drawing.Rectangle line = new System.Drawing.Rectangle(bounds.X + 4, bounds.Y + (i + 1) * LineHeight, bounds.Width - 6, LineHeight);
 						if (line.Bottom > bounds.Bottom)
 							break;
@@ -555,6 +571,7 @@ namespace Infragistics.Win.UltraWinSchedule
 						System.Drawing.Color lineFore = UltraCalendarLook.ForeColorOf(lineAppearances);
 						System.Windows.Forms.TextRenderer.DrawText(g, text, this.Font, line, !lineFore.IsEmpty ? lineFore : dayLook.ForeColor.IsEmpty ? this.ForeColor : dayLook.ForeColor, flags);
 					}
+					this.DrawMoreItems(g, bounds, activities.Count);
 				}
 			}
 		}

@@ -20,9 +20,8 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.Text = "Page Setup: " + printStyle;
 			this.FormBorderStyle = FormBorderStyle.FixedDialog;
 			this.StartPosition = FormStartPosition.CenterParent;
-			this.ClientSize = new System.Drawing.Size(360, 48);
 
-			FlowLayoutPanel buttons = new FlowLayoutPanel { Dock = DockStyle.Fill, FlowDirection = FlowDirection.RightToLeft };
+			FlowLayoutPanel buttons = new FlowLayoutPanel { Dock = DockStyle.Fill, FlowDirection = FlowDirection.RightToLeft, WrapContents = false };
 			this.OkButton = new Button { Text = "OK", DialogResult = DialogResult.OK };
 			this.CancelDialogButton = new Button { Text = "Cancel", DialogResult = DialogResult.Cancel };
 			this.PrintButton = new Button { Text = "Print..." };
@@ -32,6 +31,9 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.PreviewButton.Click += (s, e) => { this.OnPrintPreviewRequested(EventArgs.Empty); this.DialogResult = DialogResult.OK; };
 			this.PageButton.Click += (s, e) => this.pageSetup.ShowDialog(this);
 			buttons.Controls.AddRange(new Control[] { this.CancelDialogButton, this.OkButton, this.PreviewButton, this.PrintButton, this.PageButton });
+			foreach (Control button in buttons.Controls)
+				button.AutoSize = true;
+			this.ClientSize = buttons.PreferredSize;
 			this.Controls.Add(buttons);
 			this.AcceptButton = this.OkButton;
 			this.CancelButton = this.CancelDialogButton;

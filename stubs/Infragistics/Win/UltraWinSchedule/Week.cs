@@ -41,6 +41,9 @@ namespace Infragistics.Win.UltraWinSchedule
 			}
 		}
 		public Year Year { get; private set; }
-		public bool Enabled { get; set; } = true;
+		private bool enabled = true;
+
+		/// <summary>Whether the week's days may be selected; a change redraws its calendar's views.</summary>
+		public bool Enabled { get { return this.enabled; } set { this.enabled = value; if (this.CalendarInfo != null) this.CalendarInfo.OnViewChanged(); } }
 	}
 }

@@ -5,6 +5,8 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public class WeeksOfYearCollection
 	{
+		/// <summary>The calendar the items are of (their Enabled changes redraw its views).</summary>
+		internal UltraCalendarInfo CalendarInfo { get; set; }
 		private readonly Dictionary<int, WeekOfYear> items = new Dictionary<int, WeekOfYear>();
 
 		/// <summary>The item (made on first use).</summary>
@@ -14,7 +16,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			{
 				WeekOfYear item;
 				if (!this.items.TryGetValue(weekNumber, out item))
-					this.items[weekNumber] = item = new WeekOfYear(weekNumber);
+					this.items[weekNumber] = item = new WeekOfYear(weekNumber) { CalendarInfo = this.CalendarInfo };
 				return item;
 			}
 		}

@@ -479,27 +479,60 @@ namespace Infragistics.Win.UltraWinTabControl
 		}
 
 		/// <summary>The side tabs: a column as wide as the widest caption, or one tab high for turned captions (at most half the control), scrolled from its first
-		/// shown tab; below them a row of the buttons (scroll buttons while the tabs don't fit).</summary>
+		/// shown tab; multi-row layouts wrap them into columns as the top tabs wrap into rows (those past MaxVisibleTabRows scrolled by previous and next
+		/// buttons); below them a row of the buttons (scroll buttons while the tabs don't fit).</summary>
 		private System.Collections.Generic.List<HeaderItem> LayOutSideTabs(System.Collections.Generic.List<UltraTab> visible, int[] widths, int spacing, System.Collections.Generic.List<HeaderPart> buttons, int thumbWidth)
 		{
 			System.Collections.Generic.List<HeaderItem> items = new System.Collections.Generic.List<HeaderItem>();
 			int height = HeaderHeight;
 			int[] heights = this.CaptionsTurned ? widths : Enumerable.Repeat(height, visible.Count).ToArray();
-			if (this.ScrollButtons != Infragistics.Win.UltraWinTabs.TabScrollButtons.None
+			if (!this.IsMultiRow && this.ScrollButtons != Infragistics.Win.UltraWinTabs.TabScrollButtons.None
 				&& (this.ScrollButtons == Infragistics.Win.UltraWinTabs.TabScrollButtons.Always || heights.Sum() + visible.Count * spacing > this.ClientSize.Height - (buttons.Count > 0 ? height : 0)))
 				buttons.InsertRange(0, this.GetScrollParts());
-			int buttonsWidth = buttons.Sum(part => part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth);
-			int column = Math.Min(Math.Max(buttonsWidth, this.CaptionsTurned ? height : widths.Length > 0 ? widths.Max() : 0), this.ClientSize.Width / 2);
-			int x = this.TabsAtRight ? this.ClientSize.Width - column : 0;
-			int area = Math.Max(0, this.ClientSize.Height - (buttons.Count > 0 ? height : 0));
-			this.firstTab = Math.Max(0, Math.Min(this.firstTab, this.GetLastFirstTab(heights, spacing, area)));
-			int y = 0;
-			for (int i = this.firstTab; i < visible.Count && (y == 0 || y + heights[i] <= area); i++)
+			bool perRow = this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowTabsPerRow && this.TabsPerRow > 0;
+			int column;
+			for (;;)
 			{
-				items.Add(new HeaderItem { Part = HeaderPart.Tab, Tab = visible[i], Bounds = new Rectangle(x, y, column, heights[i]) });
-				y += heights[i] + spacing;
+				int buttonsWidth = buttons.Sum(part => part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth);
+				column = Math.Min(Math.Max(buttonsWidth, this.CaptionsTurned ? height : widths.Length > 0 ? widths.Max() : 0), this.ClientSize.Width / 2);
+				int area = Math.Max(0, this.ClientSize.Height - (buttons.Count > 0 ? height : 0));
+				this.firstTab = this.IsMultiRow ? 0 : Math.Max(0, Math.Min(this.firstTab, this.GetLastFirstTab(heights, spacing, area)));
+				int x = 0, y = 0;
+				for (int i = this.firstTab; i < visible.Count; i++)
+				{
+					int tabHeight = perRow ? Math.Max(1, area / this.TabsPerRow) : heights[i];
+					if (this.IsMultiRow && i > 0 && (perRow ? i % this.TabsPerRow == 0 : y + tabHeight > area))
+					{
+						x += column + this.InterRowSpacing.Value;
+						y = 0;
+					}
+					if (!this.IsMultiRow && y > 0 && y + tabHeight > area)
+						break;
+					items.Add(new HeaderItem { Part = HeaderPart.Tab, Tab = visible[i], Bounds = new Rectangle(x, y, column, tabHeight) });
+					y += tabHeight + spacing;
+				}
+				if (this.IsMultiRow && this.MaxVisibleTabRows > 0 && this.ScrollButtons != Infragistics.Win.UltraWinTabs.TabScrollButtons.None && !buttons.Contains(HeaderPart.Previous)
+					&& items.Select(item => item.Bounds.X).Distinct().Count() > this.MaxVisibleTabRows)
+				{
+					buttons.InsertRange(0, new HeaderPart[] { HeaderPart.Previous, HeaderPart.Next });
+					items.Clear();
+					continue;
+				}
+				break;
 			}
-			int buttonX = x;
+			if (this.IsMultiRow)
+			{
+				// The columns are the rows turned: the selected tab's column moves next to the page, and MaxVisibleTabRows of them show.
+				Transpose(items);
+				if (this.MultiRowSelectionStyle != Infragistics.Win.UltraWinTabs.MultiRowSelectionStyle.MaintainRowOrder)
+					this.MoveSelectedRowNextToPage(items);
+				if (this.MaxVisibleTabRows > 0)
+					this.ShowVisibleRows(items);
+				Transpose(items);
+			}
+			int shift = this.TabsAtRight ? this.ClientSize.Width - Math.Max(column, items.Count > 0 ? items.Max(item => item.Bounds.Right) : 0) : 0;
+			MoveRight(items, item => shift);
+			int buttonX = shift;
 			foreach (HeaderPart part in buttons)
 			{
 				int width = part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth;
@@ -507,6 +540,29 @@ namespace Infragistics.Win.UltraWinTabControl
 				buttonX += width;
 			}
 			return items;
+		}
+
+		/// <summary>Moves each item right by the distance given for it.</summary>
+		private static void MoveRight(System.Collections.Generic.List<HeaderItem> items, Func<HeaderItem, int> distance)
+		{
+			int[] distances = items.Select(distance).ToArray();
+			for (int i = 0; i < items.Count; i++)
+			{
+				HeaderItem item = items[i];
+				item.Bounds.X += distances[i];
+				items[i] = item;
+			}
+		}
+
+		/// <summary>Swaps each item's across and along (a column of tabs for a row).</summary>
+		private static void Transpose(System.Collections.Generic.List<HeaderItem> items)
+		{
+			for (int i = 0; i < items.Count; i++)
+			{
+				HeaderItem item = items[i];
+				item.Bounds = new Rectangle(item.Bounds.Y, item.Bounds.X, item.Bounds.Height, item.Bounds.Width);
+				items[i] = item;
+			}
 		}
 
 		/// <summary>The width of the column of side tabs.</summary>
@@ -572,14 +628,14 @@ namespace Infragistics.Win.UltraWinTabControl
 				if (this.ScrollButtons == Infragistics.Win.UltraWinTabs.TabScrollButtons.Always || total > this.ClientSize.Width - buttons.Count * HeaderButtonWidth)
 					buttons.InsertRange(0, this.GetScrollParts());
 			}
-			int buttonsWidth;
+			int buttonsWidth, area;
 			// Rows of tabs past MaxVisibleTabRows scroll: the previous and next buttons then take their place in the row (and the rows are laid out again).
 			for (;;)
 			{
 				buttonsWidth = 0;
 				foreach (HeaderPart part in buttons)
 					buttonsWidth += part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth;
-				int area = Math.Max(0, this.ClientSize.Width - buttonsWidth - (buttonsWidth > 0 ? 2 : 0));
+				area = Math.Max(0, this.ClientSize.Width - buttonsWidth - (buttonsWidth > 0 ? 2 : 0));
 				int x = 0, y = 0;
 				bool perRow = this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowTabsPerRow && this.TabsPerRow > 0;
 				if (this.IsMultiRow)
@@ -610,6 +666,9 @@ namespace Infragistics.Win.UltraWinTabControl
 				}
 				break;
 			}
+			// The right orientations put each row's tabs at its far end, next to the buttons.
+			if (this.TabOrientation == Infragistics.Win.UltraWinTabs.TabOrientation.TopRight || this.TabOrientation == Infragistics.Win.UltraWinTabs.TabOrientation.BottomRight)
+				MoveRight(items, item => Math.Max(0, area - items.Where(other => other.Bounds.Y == item.Bounds.Y).Max(other => other.Bounds.Right)));
 			if (this.IsMultiRow && this.MultiRowSelectionStyle != Infragistics.Win.UltraWinTabs.MultiRowSelectionStyle.MaintainRowOrder)
 				this.MoveSelectedRowNextToPage(items);
 			if (this.IsMultiRow && this.MaxVisibleTabRows > 0)
@@ -624,7 +683,7 @@ namespace Infragistics.Win.UltraWinTabControl
 			return items;
 		}
 
-		/// <summary>Moves the selected tab's row next to the page (the last row, or the first for tabs below the page); the rows
+		/// <summary>Moves the selected tab's row next to the page (the last row, or the first for tabs below or right of the page); the rows
 		/// between close up.</summary>
 		private void MoveSelectedRowNextToPage(System.Collections.Generic.List<HeaderItem> items)
 		{
@@ -634,7 +693,7 @@ namespace Infragistics.Win.UltraWinTabControl
 				return;
 			System.Collections.Generic.List<int> order = new System.Collections.Generic.List<int>(rows);
 			order.Remove(selected.Bounds.Y);
-			order.Insert(this.TabsAtBottom ? 0 : order.Count, selected.Bounds.Y);
+			order.Insert(this.TabsAtBottom || this.TabsAtRight ? 0 : order.Count, selected.Bounds.Y);
 			for (int i = 0; i < items.Count; i++)
 			{
 				HeaderItem item = items[i];
@@ -859,7 +918,7 @@ namespace Infragistics.Win.UltraWinTabControl
 						break;
 					default:
 						ControlPaint.DrawButton(e.Graphics, bounds, ButtonState.Normal);
-						DrawScrollGlyph(e.Graphics, bounds, item.Part, this.ForeColor, this.IsMultiRow);
+						DrawScrollGlyph(e.Graphics, bounds, item.Part, this.ForeColor, this.IsMultiRow && !this.TabsAtSide);
 						break;
 				}
 			}

@@ -1757,7 +1757,7 @@ namespace Infragistics.Win.UltraWinTree
 		}
 
 		/// <summary>Scrolls so that the node's line is inside the tree.</summary>
-		private void EnsureVisible(UltraTreeNode node)
+		internal void EnsureVisible(UltraTreeNode node)
 		{
 			this.GetVisibleNodes();
 			if (node.Bounds.Top < 0)
@@ -1765,6 +1765,12 @@ namespace Infragistics.Win.UltraWinTree
 			else if (node.Bounds.Bottom > this.ViewHeight)
 				this.scrollOffset += Math.Min(node.Bounds.Top, node.Bounds.Bottom - this.ViewHeight);
 			this.GetVisibleNodes();
+		}
+
+		/// <summary>Whether the node is shown and its line lies inside the tree, as the last layout placed it.</summary>
+		internal bool IsInView(UltraTreeNode node)
+		{
+			return this.shownNodes.Contains(node) && node.Bounds.Top >= 0 && node.Bounds.Bottom <= this.ViewHeight;
 		}
 
 		protected override bool IsInputKey(Keys keyData)

@@ -68,10 +68,10 @@ namespace Infragistics.Win.UltraWinTree
 		public AllowCellEdit AllowCellEdit { get; set; }
 		private bool expanded;
 
-		/// <summary>Whether the node shows in the tree's visible area (the stand-in tree shows every node).</summary>
+		/// <summary>Whether the node's line lies inside the tree's view (shown, and the tree scrolled to it).</summary>
 		public bool IsInView
 		{
-			get { return true; }
+			get { return this.Control != null && this.Control.IsInView(this); }
 		}
 
 		/// <summary>Expanding raises the tree's BeforeExpand first; a cancel leaves the node collapsed.</summary>
@@ -147,9 +147,16 @@ namespace Infragistics.Win.UltraWinTree
 			get { return this.nodes ?? (this.nodes = new TreeNodesCollection(null, this)); }
 		}
 
-		/// <summary>Scrolls the tree to show the node (the stand-in tree shows every node: nothing to do).</summary>
+		/// <summary>Expands the node's ancestors and scrolls the tree to show the node.</summary>
 		public void BringIntoView()
 		{
+			for (UltraTreeNode parent = this.Parent; parent != null; parent = parent.Parent)
+				parent.Expanded = true;
+			if (this.Control != null)
+			{
+				this.Control.EnsureVisible(this);
+				this.Control.Invalidate();
+			}
 		}
 
 		public bool HasNodes
