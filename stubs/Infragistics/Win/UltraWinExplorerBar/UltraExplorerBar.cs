@@ -540,10 +540,13 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			if (header != null)
 			{
 				// Only a left press expands or selects the group: a right press leaves them alone, and its release opens the menu for the header pressed (OnRightClick).
-				if (e.Button == MouseButtons.Left && this.IsExplorerBarStyle)
-					this.ToggleExpanded(header);
-				else if (e.Button == MouseButtons.Left)
-					this.SelectedGroup = header;
+				if (e.Button == MouseButtons.Left)
+				{
+					if (this.IsExplorerBarStyle)
+						this.ToggleExpanded(header);
+					else
+						this.SelectedGroup = header;
+				}
 				this.OnHeaderPressed(header, e);
 				return;
 			}

@@ -113,7 +113,13 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>Whether the date's month takes the alternate month appearances, where they are used: the current month doesn't, the months either side do, and so on.</summary>
 		internal bool IsAlternateMonth(DateTime date)
 		{
-			return this.UseAlternateMonthAppearances && ((date.Year - DateTime.Today.Year) * 12 + date.Month - DateTime.Today.Month) % 2 != 0;
+			return this.UseAlternateMonthAppearances && IsAlternateToCurrentMonth(date);
+		}
+
+		/// <summary>Whether the date's month lies an odd number of months from the current one (the months that alternate with it).</summary>
+		internal static bool IsAlternateToCurrentMonth(DateTime date)
+		{
+			return ((date.Year - DateTime.Today.Year) * 12 + date.Month - DateTime.Today.Month) % 2 != 0;
 		}
 
 		/// <summary>Whether the scroll buttons show in the month headers.</summary>

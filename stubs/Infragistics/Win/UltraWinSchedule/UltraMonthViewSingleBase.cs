@@ -528,7 +528,7 @@ namespace Infragistics.Win.UltraWinSchedule
 					bool active = this.CalendarInfo.ActiveDay != null && this.CalendarInfo.ActiveDay.Date == date;
 					bool daySelected = active || System.Linq.Enumerable.Any(this.CalendarInfo.SelectedDateRanges, range => range.StartDate <= date && date <= range.EndDate);
 					System.Collections.Generic.List<AppearanceBase> dayAppearances = new System.Collections.Generic.List<AppearanceBase>(look.DayAppearances(date, week));
-					if (this is UltraMonthViewSingle && ((date.Year - System.DateTime.Today.Year) * 12 + date.Month - System.DateTime.Today.Month) % 2 != 0)
+					if (this is UltraMonthViewSingle && UltraMonthViewMulti.IsAlternateToCurrentMonth(date))
 						dayAppearances.Add(look.AlternateMonthDayAppearance);
 					if (date == System.DateTime.Today)
 						dayAppearances.Add(look.TodayAppearance);
