@@ -1966,10 +1966,11 @@ namespace AppointmentDialog2007_CS
 				{
 					// An end time that becomes earlier than the start is read as the next day. For
 					// example, start 23:00 and end 00:30 moves the end date forward one day, once:
-					// further changes that keep the end before the start (each key typed) leave it.
+					// further changes that keep the end before the start (each key typed) leave it, and
+					// so does filling the dialog from an appointment, whose end date is already right.
 					bool endBeforeStart = timeEnd.Subtract( timeStart ).TotalMinutes < 0, wasBeforeStart = this.endBeforeStart;
 					this.endBeforeStart = endBeforeStart;
-					if ( endBeforeStart && !wasBeforeStart )
+					if ( endBeforeStart && !wasBeforeStart && !this.isInitializing )
 					{
 						DateTime dateTime = (DateTime)this.dtpEndTime.Value;
 						// Setting the end date raises this handler again for dtpEndTime, and that

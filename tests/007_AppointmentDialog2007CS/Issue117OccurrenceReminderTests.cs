@@ -72,7 +72,7 @@ namespace AppointmentDialog2007CS.Tests
             return Application.OpenForms.OfType<AppointmentDialog2007>().Single();
         }
 
-        private static System.Collections.Generic.IEnumerable<Control> Descendants(Control parent)
+        internal static System.Collections.Generic.IEnumerable<Control> Descendants(Control parent)
         {
             return parent.Controls.Cast<Control>().SelectMany(c => new[] { c }.Concat(Descendants(c)));
         }

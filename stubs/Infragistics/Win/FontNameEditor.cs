@@ -10,7 +10,7 @@ namespace Infragistics.Win
 			get { return this.valueList ?? (this.valueList = new ValueList()); }
 		}
 
-		/// <summary>Whether each font name is drawn in its own font (kept as set).</summary>
-		public bool ShowFontNamesInFont { get; set; }
+		/// <summary>Whether each font name is drawn in its own font (on until set off).</summary>
+		public bool ShowFontNamesInFont { get; set; } = true;
 	}
 }

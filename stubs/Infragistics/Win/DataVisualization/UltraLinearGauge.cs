@@ -1,11 +1,11 @@
-// Stand-in for the vendor control library (not its code): the linear gauge control, keeping its value, scale, brushes and bands.
+// Stand-in for the vendor control library (not its code): the linear gauge control, keeping its value, scale, brushes and bands (its needle dragged in UltraLinearGauge.Needle.cs).
 using System.Collections.ObjectModel;
 using System.ComponentModel;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.DataVisualization
 {
-    public class UltraLinearGauge : Control, ISupportInitialize
+    public partial class UltraLinearGauge : Control, ISupportInitialize
     {
         private double value;
         private double minimumValue;
@@ -80,7 +80,7 @@ namespace Infragistics.Win.DataVisualization
             double span = this.MaximumValue - this.MinimumValue;
             if (span <= 0)
                 return;
-            System.Drawing.Rectangle scale = new System.Drawing.Rectangle(10, 5, System.Math.Max(1, this.Width - 20), System.Math.Max(1, this.Height / 2));
+            System.Drawing.Rectangle scale = this.ScaleBounds;
             System.Func<double, int> x = v => scale.Left + (int)((v - this.MinimumValue) / span * scale.Width);
             int shade = 0;
             foreach (LinearGraphRange range in this.Ranges)

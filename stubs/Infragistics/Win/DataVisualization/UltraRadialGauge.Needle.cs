@@ -61,7 +61,7 @@ namespace Infragistics.Win.DataVisualization
             return gradient != null && gradient.GradientStops.Count > 0 ? gradient.GradientStops[0].Color : fallback;
         }
 
-        /// <summary>Drawn plainly: the backing circle, the ranges as bands from their inner to their outer extents, a tick and label at each interval of the scale (a tenth of it where none is set) and the needle at the value.</summary>
+        /// <summary>Drawn plainly: the backing circle, the scale and the ranges as bands from their inner to their outer extents, a tick and label at each interval of the scale (a tenth of it where none is set) with MinorTickCount minor ticks between, and the needle at the value.</summary>
         protected override void OnPaint(PaintEventArgs e)
         {
             base.OnPaint(e);
@@ -71,6 +71,10 @@ namespace Infragistics.Win.DataVisualization
             PointF c = this.Center;
             using (Pen pen = new Pen(ColorOf(this.BackingOutline, SystemColors.ControlDark), (float)Math.Max(1, this.BackingStrokeThickness)))
                 g.DrawEllipse(pen, c.X - r, c.Y - r, 2 * r, 2 * r);
+            float scaleMiddle = (float)((this.ScaleStartExtent + this.ScaleEndExtent) / 2 * r);
+            if (this.ScaleEndExtent > this.ScaleStartExtent)
+                using (Pen pen = new Pen(ColorOf(this.ScaleBrush, SystemColors.ControlLight), (float)((this.ScaleEndExtent - this.ScaleStartExtent) * r)))
+                    g.DrawArc(pen, c.X - scaleMiddle, c.Y - scaleMiddle, 2 * scaleMiddle, 2 * scaleMiddle, (float)this.ScaleStartAngle, (float)this.Sweep);
             foreach (RadialGaugeRange range in this.Ranges)
             {
                 float outer = (float)((range.OuterStartExtent + range.OuterEndExtent) / 2 * r), inner = (float)((range.InnerStartExtent + range.InnerEndExtent) / 2 * r);
@@ -82,18 +86,25 @@ namespace Infragistics.Win.DataVisualization
             }
             double span = this.MaximumValue - this.MinimumValue;
             double interval = this.LabelInterval > 0 ? this.LabelInterval : Math.Abs(span) / 10;
-            for (int i = 0; interval > 0 && i <= Math.Round(Math.Abs(span) / interval); i++)
+            double minor = interval / (this.MinorTickCount + 1) * Math.Sign(span);
+            Pen tickPen = new Pen(ColorOf(this.TickBrush, SystemColors.ControlText), (float)Math.Max(1, this.TickStrokeThickness));
+            Pen minorTickPen = new Pen(ColorOf(this.MinorTickBrush, SystemColors.ControlText), (float)Math.Max(1, this.MinorTickStrokeThickness));
+            for (int i = 0; interval > 0 && i <= Math.Floor(Math.Abs(span) / interval + 1e-9); i++)
             {
                 double value = this.MinimumValue + i * interval * Math.Sign(span);
                 double angle = this.AngleOf(value);
-                g.DrawLine(SystemPens.ControlText, this.PointAt(angle, this.TickStartExtent > 0 ? this.TickStartExtent : 0.5), this.PointAt(angle, this.TickEndExtent > 0 ? this.TickEndExtent : 0.57));
+                g.DrawLine(tickPen, this.PointAt(angle, this.TickStartExtent > 0 ? this.TickStartExtent : 0.5), this.PointAt(angle, this.TickEndExtent > 0 ? this.TickEndExtent : 0.57));
+                for (int j = 1; j <= this.MinorTickCount && Math.Abs(value + j * minor - this.MinimumValue) < Math.Abs(span); j++)
+                    g.DrawLine(minorTickPen, this.PointAt(this.AngleOf(value + j * minor), this.MinorTickStartExtent > 0 ? this.MinorTickStartExtent : 0.54), this.PointAt(this.AngleOf(value + j * minor), this.MinorTickEndExtent > 0 ? this.MinorTickEndExtent : 0.57));
                 string label = value.ToString();
                 Size size = TextRenderer.MeasureText(label, this.Font);
                 PointF at = this.PointAt(angle, this.LabelExtent > 0 ? this.LabelExtent : 0.65);
                 TextRenderer.DrawText(g, label, this.Font, new System.Drawing.Point((int)(at.X - size.Width / 2f), (int)(at.Y - size.Height / 2f)), this.ForeColor);
             }
+            tickPen.Dispose();
+            minorTickPen.Dispose();
             using (Pen pen = new Pen(ColorOf(this.NeedleBrush, SystemColors.ControlText), 4))
-                g.DrawLine(pen, c, this.NeedleTip);
+                g.DrawLine(pen, this.PointAt(this.AngleOf(this.Value), this.NeedleStartExtent), this.NeedleTip);
             using (SolidBrush brush = new SolidBrush(ColorOf(this.NeedlePivotBrush, SystemColors.ControlText)))
                 g.FillEllipse(brush, c.X - 7, c.Y - 7, 14, 14);
         }

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): the radial gauge control, keeping its value and settings (drawn and dragged in UltraRadialGauge.Needle.cs).
+// Stand-in for the vendor control library (not its code): the radial gauge control, keeping its value and settings, a change to any it draws showing at once (drawn and dragged in UltraRadialGauge.Needle.cs).
 using System.Drawing;
 using System.Windows.Forms;
 
@@ -7,6 +7,18 @@ namespace Infragistics.Win.DataVisualization
     public partial class UltraRadialGauge : Control
     {
         private double value;
+        private double minimumValue, maximumValue = 100, labelExtent, labelInterval, tickStrokeThickness, minorTickStrokeThickness, needleStartExtent, needleEndExtent;
+        private double scaleStartAngle = 135, scaleEndAngle = 45, scaleStartExtent, scaleEndExtent, tickStartExtent, tickEndExtent, minorTickStartExtent, minorTickEndExtent, backingStrokeThickness;
+        private int minorTickCount;
+        private Brush scaleBrush, tickBrush, minorTickBrush, backingOutline, needleBrush, needlePivotBrush;
+        private Infragistics.Portable.Graphics.Media.SweepDirection scaleSweepDirection = Infragistics.Portable.Graphics.Media.SweepDirection.Clockwise;
+
+        /// <summary>A new setting that the gauge draws shows at once.</summary>
+        private void Set<T>(ref T field, T value)
+        {
+            field = value;
+            this.Invalidate();
+        }
 
         /// <summary>The value the needle points at (a new value shows at once).</summary>
         public double Value
@@ -18,17 +30,18 @@ namespace Infragistics.Win.DataVisualization
         /// <summary>Milliseconds the needle takes to move to a new value.</summary>
         public int TransitionDuration { get; set; }
 
-        public double MinimumValue { get; set; }
-        public double MaximumValue { get; set; }
-        public Brush ScaleBrush { get; set; }
+        /// <summary>The scale runs from 0 to 100 unless set.</summary>
+        public double MinimumValue { get { return this.minimumValue; } set { this.Set(ref this.minimumValue, value); } }
+        public double MaximumValue { get { return this.maximumValue; } set { this.Set(ref this.maximumValue, value); } }
+        public Brush ScaleBrush { get { return this.scaleBrush; } set { this.Set(ref this.scaleBrush, value); } }
         public double FontSize { get; set; }
-        public double LabelExtent { get; set; }
-        public double LabelInterval { get; set; }
-        public double TickStrokeThickness { get; set; }
-        public int MinorTickCount { get; set; }
-        public double MinorTickStrokeThickness { get; set; }
-        public Brush TickBrush { get; set; }
-        public Brush MinorTickBrush { get; set; }
+        public double LabelExtent { get { return this.labelExtent; } set { this.Set(ref this.labelExtent, value); } }
+        public double LabelInterval { get { return this.labelInterval; } set { this.Set(ref this.labelInterval, value); } }
+        public double TickStrokeThickness { get { return this.tickStrokeThickness; } set { this.Set(ref this.tickStrokeThickness, value); } }
+        public int MinorTickCount { get { return this.minorTickCount; } set { this.Set(ref this.minorTickCount, value); } }
+        public double MinorTickStrokeThickness { get { return this.minorTickStrokeThickness; } set { this.Set(ref this.minorTickStrokeThickness, value); } }
+        public Brush TickBrush { get { return this.tickBrush; } set { this.Set(ref this.tickBrush, value); } }
+        public Brush MinorTickBrush { get { return this.minorTickBrush; } set { this.Set(ref this.minorTickBrush, value); } }
 
         /// <summary>The Reset methods put a tick setting back to its unset value.</summary>
         public void ResetTickStartExtent() { this.TickStartExtent = 0; }
@@ -42,8 +55,8 @@ namespace Infragistics.Win.DataVisualization
         public void ResetMinorTickBrush() { this.MinorTickBrush = null; }
         public RadialGaugeNeedleShape NeedleShape { get; set; }
         public RadialGaugePivotShape NeedlePivotShape { get; set; }
-        public double NeedleStartExtent { get; set; }
-        public double NeedleEndExtent { get; set; }
+        public double NeedleStartExtent { get { return this.needleStartExtent; } set { this.Set(ref this.needleStartExtent, value); } }
+        public double NeedleEndExtent { get { return this.needleEndExtent; } set { this.Set(ref this.needleEndExtent, value); } }
         public double NeedleStartWidthRatio { get; set; }
         public double NeedleEndWidthRatio { get; set; }
         public void ResetNeedleStartExtent() { this.NeedleStartExtent = 0; }
@@ -55,21 +68,21 @@ namespace Infragistics.Win.DataVisualization
         public void ResetNeedlePivotBrush() { this.NeedlePivotBrush = null; }
         public void ResetNeedlePivotOutline() { this.NeedlePivotOutline = null; }
         /// <summary>The angles (degrees, clockwise from the right) the scale starts and ends at: by default from bottom left round over the top to bottom right.</summary>
-        public double ScaleStartAngle { get; set; } = 135;
-        public double ScaleEndAngle { get; set; } = 45;
-        public double ScaleStartExtent { get; set; }
-        public double ScaleEndExtent { get; set; }
+        public double ScaleStartAngle { get { return this.scaleStartAngle; } set { this.Set(ref this.scaleStartAngle, value); } }
+        public double ScaleEndAngle { get { return this.scaleEndAngle; } set { this.Set(ref this.scaleEndAngle, value); } }
+        public double ScaleStartExtent { get { return this.scaleStartExtent; } set { this.Set(ref this.scaleStartExtent, value); } }
+        public double ScaleEndExtent { get { return this.scaleEndExtent; } set { this.Set(ref this.scaleEndExtent, value); } }
         public double ScaleOversweep { get; set; }
-        public Infragistics.Portable.Graphics.Media.SweepDirection ScaleSweepDirection { get; set; } = Infragistics.Portable.Graphics.Media.SweepDirection.Clockwise;
-        public double TickStartExtent { get; set; }
-        public double TickEndExtent { get; set; }
-        public double MinorTickStartExtent { get; set; }
-        public double MinorTickEndExtent { get; set; }
-        public double BackingStrokeThickness { get; set; }
-        public Brush BackingOutline { get; set; }
-        public Brush NeedleBrush { get; set; }
+        public Infragistics.Portable.Graphics.Media.SweepDirection ScaleSweepDirection { get { return this.scaleSweepDirection; } set { this.Set(ref this.scaleSweepDirection, value); } }
+        public double TickStartExtent { get { return this.tickStartExtent; } set { this.Set(ref this.tickStartExtent, value); } }
+        public double TickEndExtent { get { return this.tickEndExtent; } set { this.Set(ref this.tickEndExtent, value); } }
+        public double MinorTickStartExtent { get { return this.minorTickStartExtent; } set { this.Set(ref this.minorTickStartExtent, value); } }
+        public double MinorTickEndExtent { get { return this.minorTickEndExtent; } set { this.Set(ref this.minorTickEndExtent, value); } }
+        public double BackingStrokeThickness { get { return this.backingStrokeThickness; } set { this.Set(ref this.backingStrokeThickness, value); } }
+        public Brush BackingOutline { get { return this.backingOutline; } set { this.Set(ref this.backingOutline, value); } }
+        public Brush NeedleBrush { get { return this.needleBrush; } set { this.Set(ref this.needleBrush, value); } }
         public Brush NeedleOutline { get; set; }
-        public Brush NeedlePivotBrush { get; set; }
+        public Brush NeedlePivotBrush { get { return this.needlePivotBrush; } set { this.Set(ref this.needlePivotBrush, value); } }
         public Brush NeedlePivotOutline { get; set; }
 
         /// <summary>Whether the user may drag the needle to a new value.</summary>

@@ -21,7 +21,7 @@ namespace Infragistics.Win.UltraWinEditors
 			if (e.Index < 0 || e.Index >= ((System.Windows.Forms.ComboBox)this).Items.Count)
 				return;
 			string name = System.Convert.ToString(((System.Windows.Forms.ComboBox)this).Items[e.Index]);
-			Font font = this.fontNameEditor != null && this.fontNameEditor.ShowFontNamesInFont ? this.FontOf(name) : this.Font;
+			Font font = ((FontNameEditor)this.EditorOfButtons).ShowFontNamesInFont ? this.FontOf(name) : this.Font;
 			e.DrawBackground();
 			System.Windows.Forms.TextRenderer.DrawText(e.Graphics, name, font, e.Bounds, (e.State & System.Windows.Forms.DrawItemState.Selected) != 0 ? SystemColors.HighlightText : this.ForeColor,
 				System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.NoPrefix | System.Windows.Forms.TextFormatFlags.EndEllipsis);
@@ -39,6 +39,18 @@ namespace Infragistics.Win.UltraWinEditors
 				this.fonts[name] = font = new Font(family, this.Font.Size, style);
 			}
 			return font;
+		}
+
+		/// <summary>The fonts the list made go with the control.</summary>
+		protected override void Dispose(bool disposing)
+		{
+			if (disposing)
+			{
+				foreach (Font font in this.fonts.Values)
+					font.Dispose();
+				this.fonts.Clear();
+			}
+			base.Dispose(disposing);
 		}
 
 		private FontNameEditor fontNameEditor;

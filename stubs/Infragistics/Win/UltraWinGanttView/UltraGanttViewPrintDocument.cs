@@ -86,6 +86,8 @@ namespace Infragistics.Win.UltraWinGanttView
 				ShowLegend show = this.LegendSettings.ShowLegend;
 				int bottom = show != ShowLegend.None ? bounds.Bottom - 2 * lineHeight : bounds.Bottom;
 				int y = bounds.Top;
+				// Every page holds as many lines as fit above the legend: the count of pages follows from the lines.
+				int perPage = System.Math.Max(1, (bottom - y) / lineHeight), pages = System.Math.Max(1, (this.lines.Count + perPage - 1) / perPage);
 				while (this.nextLine < this.lines.Count && y + lineHeight <= bottom)
 				{
 					e.Graphics.DrawString(this.lines[this.nextLine++], font, Brushes.Black, bounds.Left, y);
@@ -98,14 +100,14 @@ namespace Infragistics.Win.UltraWinGanttView
 				if (legend)
 				{
 					GanttViewLegendDetailsAreaSettings details = this.LegendSettings.DetailsAreaSettings;
-					e.Graphics.DrawString(this.ReplaceTokens(details.TextCenter), font, Brushes.Black, bounds.Left + bounds.Width / 2, bottom + lineHeight);
-					e.Graphics.DrawString(this.ReplaceTokens(details.TextRight), font, Brushes.Black, bounds.Right - bounds.Width / 4, bottom + lineHeight);
+					e.Graphics.DrawString(this.ReplaceTokens(details.TextCenter, pages), font, Brushes.Black, bounds.Left + bounds.Width / 2, bottom + lineHeight);
+					e.Graphics.DrawString(this.ReplaceTokens(details.TextRight, pages), font, Brushes.Black, bounds.Right - bounds.Width / 4, bottom + lineHeight);
 				}
 			}
 		}
 
-		/// <summary>The text with each print token replaced by its value on the current page.</summary>
-		private string ReplaceTokens(string text)
+		/// <summary>The text with each print token replaced by its value on the current page (of the printout's pages).</summary>
+		private string ReplaceTokens(string text, int pages)
 		{
 			if (string.IsNullOrEmpty(text))
 				return string.Empty;
@@ -113,6 +115,7 @@ namespace Infragistics.Win.UltraWinGanttView
 			return text.Replace(DatePrintedToken, now.ToShortDateString())
 				.Replace(TimePrintedToken, now.ToShortTimeString())
 				.Replace(PageNumberToken, this.page.ToString())
+				.Replace(TotalPagesToken, pages.ToString())
 				.Replace(VerticalPageNumberToken, this.page.ToString())
 				.Replace(HorizontalPageNumberToken, "1")
 				.Replace(UserNameToken, Environment.UserName);

@@ -33,7 +33,17 @@ namespace Infragistics.Win.UltraWinGrid
 				return columnHeader == null ? null : columnHeader.Column;
 			}
 		}
-		public Appearance Appearance { get { return this.appearance ?? (this.appearance = new Appearance()); } set { this.appearance = value; } }
+		/// <summary>A change of the header's appearance redraws its grid.</summary>
+		public Appearance Appearance
+		{
+			get { return this.appearance ?? (this.Appearance = new Appearance()); }
+			set
+			{
+				this.appearance = value;
+				if (value != null)
+					value.Changed += (sender, e) => { if (this.Band != null) this.Band.InvalidateGrid(); };
+			}
+		}
 		private Appearance appearance;
 		public int Height { get; set; } = 20;
 		public bool Enabled { get; set; } = true;

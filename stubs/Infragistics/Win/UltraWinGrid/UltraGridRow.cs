@@ -445,10 +445,20 @@ namespace Infragistics.Win.UltraWinGrid
 		public int RowSpacingAfter { get; set; }
 		public int RowSpacingBefore { get; set; }
 		public object Tag { get; set; }
-		public Appearance RowSelectorAppearance { get { return this.rowSelectorAppearance ?? (this.rowSelectorAppearance = new Appearance()); } set { this.rowSelectorAppearance = value; } }
+		/// <summary>A change of the row selector's appearance redraws its grid.</summary>
+		public Appearance RowSelectorAppearance { get { return this.rowSelectorAppearance ?? (this.RowSelectorAppearance = new Appearance()); } set { this.rowSelectorAppearance = this.Redrawn(value); } }
 		private Appearance rowSelectorAppearance;
-		public Appearance PreviewAppearance { get { return this.previewAppearance ?? (this.previewAppearance = new Appearance()); } set { this.previewAppearance = value; } }
+		/// <summary>A change of the preview area's appearance redraws its grid.</summary>
+		public Appearance PreviewAppearance { get { return this.previewAppearance ?? (this.PreviewAppearance = new Appearance()); } set { this.previewAppearance = this.Redrawn(value); } }
 		private Appearance previewAppearance;
+
+		/// <summary>The appearance, whose changes redraw the row's grid.</summary>
+		private Appearance Redrawn(Appearance appearance)
+		{
+			if (appearance != null)
+				appearance.Changed += (sender, e) => { if (this.Grid != null) this.Grid.Invalidate(); };
+			return appearance;
+		}
 		/// <summary>Whether printing starts a new page at this row (UltraGridPrintDocument.OnPrintPage).</summary>
 		public bool StartsNewPrintedPage { get; set; }
 

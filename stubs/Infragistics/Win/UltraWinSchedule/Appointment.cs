@@ -18,17 +18,26 @@ namespace Infragistics.Win.UltraWinSchedule
 		private bool allDayEvent;
 
 		// A bound appointment's times, texts and owner go to its row's member fields as they change.
-		public DateTime StartDateTime { get { return this.startDateTime; } set { this.startDateTime = value; this.WriteToRow(b => b.StartDateTimeMember, value); } }
+		public DateTime StartDateTime { get { return this.startDateTime; } set { this.Vary(value != this.startDateTime); this.startDateTime = value; this.WriteToRow(b => b.StartDateTimeMember, value); } }
 
 		/// <summary>The day the appointment starts on.</summary>
 		public Day Day
 		{
 			get { return this.CalendarInfo != null ? this.CalendarInfo.GetDay(this.StartDateTime, true) : new Day(this.StartDateTime); }
 		}
-		public DateTime EndDateTime { get { return this.endDateTime; } set { this.endDateTime = value; this.WriteToRow(b => b.EndDateTimeMember, value); } }
-		public string Subject { get { return this.subject; } set { this.subject = value; this.WriteToRow(b => b.SubjectMember, value); } }
-		public bool AllDayEvent { get { return this.allDayEvent; } set { this.allDayEvent = value; this.WriteToRow(b => b.AllDayEventMember, value); } }
-		public string Description { get { return this.description; } set { this.description = value; this.WriteToRow(b => b.DescriptionMember, value); } }
+		public DateTime EndDateTime { get { return this.endDateTime; } set { this.Vary(value != this.endDateTime); this.endDateTime = value; this.WriteToRow(b => b.EndDateTimeMember, value); } }
+		public string Subject { get { return this.subject; } set { this.Vary(value != this.subject); this.subject = value; this.WriteToRow(b => b.SubjectMember, value); } }
+		public bool AllDayEvent { get { return this.allDayEvent; } set { this.Vary(value != this.allDayEvent); this.allDayEvent = value; this.WriteToRow(b => b.AllDayEventMember, value); } }
+		public string Description { get { return this.description; } set { this.Vary(value != this.description); this.description = value; this.WriteToRow(b => b.DescriptionMember, value); } }
+
+		/// <summary>An occurrence whose times or texts change (by code, as by a drag or a dialog) becomes a changed occurrence (a variance)
+		/// of its series, which then keeps them; the series' own updates of its occurrences leave them plain occurrences.</summary>
+		private void Vary(bool changed)
+		{
+			AppointmentRecurrence recurrence = this.RecurringAppointmentRoot == null ? null : this.RecurringAppointmentRoot.Recurrence;
+			if (changed && recurrence != null && !recurrence.FollowingSeries && !recurrence.Variances.Contains(this))
+				recurrence.Variances.Add(this);
+		}
 
 		/// <summary>Writes the value to the member field (of the calendar's appointments binding) of the bound appointment's row.</summary>
 		private void WriteToRow(Func<AppointmentsDataBinding, string> member, object value)
@@ -79,8 +88,19 @@ namespace Infragistics.Win.UltraWinSchedule
 			get { return this.Recurrence != null && this.RecurringAppointmentRoot == null; }
 		}
 
-		/// <summary>Whether the occurrence was removed from its series.</summary>
-		public bool IsRemoved { get; set; }
+		private bool isRemoved;
+
+		/// <summary>Whether the occurrence was removed from its series; the calendar's views leave it out at once.</summary>
+		public bool IsRemoved
+		{
+			get { return this.isRemoved; }
+			set
+			{
+				this.isRemoved = value;
+				if (this.CalendarInfo != null)
+					this.CalendarInfo.OnViewChanged();
+			}
+		}
 
 		private Reminder reminder;
 

@@ -163,6 +163,9 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		private readonly System.Collections.Generic.Dictionary<System.DateTime, Appointment> occurrences = new System.Collections.Generic.Dictionary<System.DateTime, Appointment>();
 
+		/// <summary>Whether the occurrences are being given the series' times and texts (which makes none of them a variance).</summary>
+		internal bool FollowingSeries { get; private set; }
+
 		/// <summary>The occurrences of the root appointment from start to end: one appointment a date, kept (so a selected or edited one
 		/// stays itself), at the root's time and for its duration (so they follow the root's times), with the root's subject and reminder, a changed one
 		/// where it now lies; an occurrence removed from the series is left out.</summary>
@@ -171,6 +174,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			System.Collections.Generic.List<Appointment> list = new System.Collections.Generic.List<Appointment>();
 			System.TimeSpan time = root.StartDateTime.TimeOfDay;
 			System.TimeSpan duration = root.EndDateTime - root.StartDateTime;
+			this.FollowingSeries = true;
 			foreach (System.DateTime date in this.GetOccurrenceDates(root.StartDateTime, start, end))
 			{
 				Appointment occurrence;
@@ -197,6 +201,7 @@ namespace Infragistics.Win.UltraWinSchedule
 				if (occurrence.StartDateTime < end && occurrence.EndDateTime > start && !occurrence.IsRemoved)
 					list.Add(occurrence);
 			}
+			this.FollowingSeries = false;
 			// A changed occurrence moved off its own date shows where it now lies.
 			foreach (Appointment variance in this.Variances)
 				if (!list.Contains(variance) && this.occurrences.ContainsValue(variance) && variance.StartDateTime < end && variance.EndDateTime > start && !variance.IsRemoved)

@@ -29,8 +29,8 @@ namespace Infragistics.Win.UltraWinSchedule
 			}
 		}
 
-		/// <summary>Whether the day is enabled, within its calendar's MinDate..MaxDate, and its day of the week, day of the month, week, week of the year
-		/// and month are enabled in its calendar (the views grey the others and do not select them).</summary>
+		/// <summary>Whether the day is enabled, within its calendar's MinDate..MaxDate, and its day of the week, day of the month, day of the year, week,
+		/// week of the year, month, month of the year and year are enabled in its calendar (the views grey the others and do not select them).</summary>
 		internal bool EnabledResolved
 		{
 			get
@@ -40,7 +40,8 @@ namespace Infragistics.Win.UltraWinSchedule
 					return this.Enabled;
 				Week week = this.Week;
 				return this.Enabled && this.Date >= info.MinDate.Date && this.Date <= info.MaxDate.Date && this.DayOfWeek.Enabled && info.DaysOfMonth[this.Date.Day].Enabled
-					&& week.Enabled && info.WeeksOfYear[week.WeekNumber].Enabled && this.Month.Enabled;
+					&& info.DaysOfYear[this.Date.Month, this.Date.Day].Enabled && week.Enabled && info.WeeksOfYear[week.WeekNumber].Enabled && this.Month.Enabled
+					&& info.MonthsOfYear[this.Date.Month].Enabled && info.GetYear(this.Date.Year).Enabled;
 			}
 		}
 

@@ -22,7 +22,10 @@ namespace Infragistics.Win.UltraWinSchedule
 		internal UltraCalendarInfo CalendarInfo { get; set; }
 		private bool enabled = true;
 		public bool Enabled { get { return this.enabled; } set { this.enabled = value; if (this.CalendarInfo != null) this.CalendarInfo.OnViewChanged(); } }
-		public bool Visible { get; set; } = true;
+		private bool visible = true;
+
+		/// <summary>Whether the month views show the day of the week; a change lays its calendar's views out again.</summary>
+		public bool Visible { get { return this.visible; } set { this.visible = value; if (this.CalendarInfo != null) this.CalendarInfo.OnViewChanged(); } }
 
 		/// <summary>Whether the day is a working day (Monday to Friday unless set).</summary>
 		public bool IsWorkDay { get; set; }

@@ -11,6 +11,9 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		public int Month { get; private set; }
 		public int Day { get; private set; }
-		public bool Enabled { get; set; } = true;
+		/// <summary>The calendar the day of the year belongs to, whose views a change of Enabled redraws.</summary>
+		internal UltraCalendarInfo CalendarInfo { get; set; }
+		private bool enabled = true;
+		public bool Enabled { get { return this.enabled; } set { this.enabled = value; if (this.CalendarInfo != null) this.CalendarInfo.OnViewChanged(); } }
 	}
 }

@@ -5,6 +5,8 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public class DaysOfYearCollection
 	{
+		/// <summary>The calendar the items are of (their Enabled changes redraw its views).</summary>
+		internal UltraCalendarInfo CalendarInfo { get; set; }
 		private readonly Dictionary<int, DayOfYear> items = new Dictionary<int, DayOfYear>();
 
 		/// <summary>The item (made on first use).</summary>
@@ -14,7 +16,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			{
 				DayOfYear item;
 				if (!this.items.TryGetValue(month * 100 + day, out item))
-					this.items[month * 100 + day] = item = new DayOfYear(month, day);
+					this.items[month * 100 + day] = item = new DayOfYear(month, day) { CalendarInfo = this.CalendarInfo };
 				return item;
 			}
 		}

@@ -5,6 +5,8 @@ namespace Infragistics.Win.UltraWinSchedule
 {
 	public class MonthsOfYearCollection
 	{
+		/// <summary>The calendar the items are of (their Enabled changes redraw its views).</summary>
+		internal UltraCalendarInfo CalendarInfo { get; set; }
 		private readonly Dictionary<int, MonthOfYear> items = new Dictionary<int, MonthOfYear>();
 
 		/// <summary>The item (made on first use).</summary>
@@ -14,7 +16,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			{
 				MonthOfYear item;
 				if (!this.items.TryGetValue(monthNumber, out item))
-					this.items[monthNumber] = item = new MonthOfYear(monthNumber);
+					this.items[monthNumber] = item = new MonthOfYear(monthNumber) { CalendarInfo = this.CalendarInfo };
 				return item;
 			}
 		}

@@ -496,6 +496,8 @@ namespace Infragistics.Win.UltraWinSchedule
 					}
 					string oldSubject = appointment.Subject, oldDescription = appointment.Description;
 					System.DateTime oldStart = appointment.StartDateTime, oldEnd = appointment.EndDateTime;
+					AppointmentRecurrence series = appointment.RecurringAppointmentRoot == null ? null : appointment.RecurringAppointmentRoot.Recurrence;
+					bool wasVariance = series != null && series.Variances.Contains(appointment);
 					appointment.Subject = subject.Text;
 					appointment.Description = description.Text;
 					appointment.StartDateTime = start.Value;
@@ -517,6 +519,9 @@ namespace Infragistics.Win.UltraWinSchedule
 						appointment.Description = oldDescription;
 						appointment.StartDateTime = oldStart;
 						appointment.EndDateTime = oldEnd;
+						// Edits not saved leave an occurrence as it was: a plain one stays one.
+						if (series != null && !wasVariance)
+							series.Variances.Remove(appointment);
 					}
 					this.OnViewChanged();
 					if (validate.CloseDialog)
@@ -727,7 +732,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 			Year year;
 			if (!this.years.TryGetValue(yearNumber, out year))
-				this.years[yearNumber] = year = new Year(yearNumber);
+				this.years[yearNumber] = year = new Year(yearNumber) { CalendarInfo = this };
 			return year;
 		}
 
@@ -736,9 +741,9 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 			this.daysOfWeek = new DaysOfWeekCollection { CalendarInfo = this };
 			this.daysOfMonth = new DaysOfMonthCollection { CalendarInfo = this };
-			this.daysOfYear = new DaysOfYearCollection();
+			this.daysOfYear = new DaysOfYearCollection { CalendarInfo = this };
 			this.weeksOfYear = new WeeksOfYearCollection { CalendarInfo = this };
-			this.monthsOfYear = new MonthsOfYearCollection();
+			this.monthsOfYear = new MonthsOfYearCollection { CalendarInfo = this };
 			this.days.Clear();
 			this.weeks.Clear();
 			this.months.Clear();

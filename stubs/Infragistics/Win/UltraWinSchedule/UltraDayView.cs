@@ -728,6 +728,9 @@ namespace Infragistics.Win.UltraWinSchedule
 			atEndEdge = false;
 			if (point.Y < this.SlotsTop)
 			{
+				// The scroll buttons lie over the events' right ends: a press there is the buttons'.
+				if (this.AllDayScrollButtons && point.X >= this.AllDayScrollButton(true).Left)
+					return null;
 				foreach (System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle> shown in this.AllDayLayout())
 					if (shown.Value.Contains(point))
 						return shown.Key;
@@ -755,7 +758,16 @@ namespace Infragistics.Win.UltraWinSchedule
 		private System.Drawing.Rectangle AllDayScrollButton(bool up)
 		{
 			int half = this.AllDayAreaHeight / 2;
-			return new System.Drawing.Rectangle(this.ClientSize.Width - ScrollWidth, up ? HeaderHeight : HeaderHeight + half, ScrollWidth, half);
+			bool bar;
+			// Shown with the bar, the buttons stand to its left.
+			int right = this.AllDayScrolls(out bar) && bar ? this.ClientSize.Width - ScrollWidth : this.ClientSize.Width;
+			return new System.Drawing.Rectangle(right - ScrollWidth, up ? HeaderHeight : HeaderHeight + half, ScrollWidth, half);
+		}
+
+		/// <summary>Whether the all-day event area shows its scroll buttons: it scrolls by buttons, or by buttons and a bar.</summary>
+		private bool AllDayScrollButtons
+		{
+			get { bool bar; return this.AllDayScrolls(out bar) && (!bar || this.allDayEventAreaScrolling == AllDayEventAreaScrolling.ScrollButtonsAndScrollBars); }
 		}
 
 		protected override void OnMouseDown(System.Windows.Forms.MouseEventArgs e)
@@ -763,8 +775,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			base.OnMouseDown(e);
 			if (this.InAppointmentGesture || this.BeginColumnResize(e))
 				return;
-			bool bar;
-			if (this.AllDayScrolls(out bar) && !bar && (this.AllDayScrollButton(true).Contains(e.Location) || this.AllDayScrollButton(false).Contains(e.Location)))
+			if (this.AllDayScrollButtons && (this.AllDayScrollButton(true).Contains(e.Location) || this.AllDayScrollButton(false).Contains(e.Location)))
 			{
 				// A scroll button moves the all-day events a line.
 				this.allDayScroll += this.AllDayScrollButton(true).Contains(e.Location) ? -1 : 1;
@@ -971,9 +982,9 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.ArrangeAllDayScrolling();
 			int area = this.AllDayAreaHeight;
 			bool bar;
-			bool scrolls = this.AllDayScrolls(out bar), buttons = scrolls && !bar;
+			bool scrolls = this.AllDayScrolls(out bar), buttons = this.AllDayScrollButtons;
 			System.Drawing.Region clip = g.Clip;
-			g.SetClip(new System.Drawing.Rectangle(DescriptorWidth, HeaderHeight, this.ClientSize.Width - DescriptorWidth - (scrolls ? ScrollWidth : 0), area));
+			g.SetClip(new System.Drawing.Rectangle(DescriptorWidth, HeaderHeight, this.ClientSize.Width - DescriptorWidth - (scrolls ? ScrollWidth : 0) - (bar && buttons ? ScrollWidth : 0), area));
 			foreach (System.Collections.Generic.KeyValuePair<Appointment, System.Drawing.Rectangle> shown in this.AllDayLayout())
 			{
 				System.Drawing.Rectangle box = shown.Value;

@@ -67,7 +67,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			get { return MonthViewMulti.UltraMonthViewMultiUIElement.HeaderHeight + 2 * Math.Max(0, this.MonthHeaderPadding.Height); }
 		}
 
-		/// <summary>The days of the week shown as columns, from the first day of the week: only the work days with DayDisplayStyle WorkDaysOnly.</summary>
+		/// <summary>The days of the week shown as columns, from the first day of the week: the visible ones, only the work days with DayDisplayStyle WorkDaysOnly.</summary>
 		internal System.Collections.Generic.List<System.DayOfWeek> DaysOfWeekShown
 		{
 			get
@@ -76,7 +76,7 @@ namespace Infragistics.Win.UltraWinSchedule
 				for (int d = 0; d < 7; d++)
 				{
 					System.DayOfWeek dow = (System.DayOfWeek)(((int)this.FirstDayOfWeekResolved + d) % 7);
-					if (this.DayDisplayStyle != DayDisplayStyle.WorkDaysOnly || this.CalendarInfo.DaysOfWeek[dow].IsWorkDay)
+					if (this.CalendarInfo.DaysOfWeek[dow].Visible && (this.DayDisplayStyle != DayDisplayStyle.WorkDaysOnly || this.CalendarInfo.DaysOfWeek[dow].IsWorkDay))
 						days.Add(dow);
 				}
 				if (days.Count == 0)

@@ -9,6 +9,9 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		public int YearNumber { get; private set; }
-		public bool Enabled { get; set; } = true;
+		/// <summary>The calendar the year belongs to, whose views a change of Enabled redraws.</summary>
+		internal UltraCalendarInfo CalendarInfo { get; set; }
+		private bool enabled = true;
+		public bool Enabled { get { return this.enabled; } set { this.enabled = value; if (this.CalendarInfo != null) this.CalendarInfo.OnViewChanged(); } }
 	}
 }

@@ -490,12 +490,12 @@ namespace Infragistics.Win.UltraWinTabControl
 				&& (this.ScrollButtons == Infragistics.Win.UltraWinTabs.TabScrollButtons.Always || heights.Sum() + visible.Count * spacing > this.ClientSize.Height - (buttons.Count > 0 ? height : 0)))
 				buttons.InsertRange(0, this.GetScrollParts());
 			bool perRow = this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowTabsPerRow && this.TabsPerRow > 0;
-			int column;
+			int column, area;
 			for (;;)
 			{
 				int buttonsWidth = buttons.Sum(part => part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth);
 				column = Math.Min(Math.Max(buttonsWidth, this.CaptionsTurned ? height : widths.Length > 0 ? widths.Max() : 0), this.ClientSize.Width / 2);
-				int area = Math.Max(0, this.ClientSize.Height - (buttons.Count > 0 ? height : 0));
+				area = Math.Max(0, this.ClientSize.Height - (buttons.Count > 0 ? height : 0));
 				this.firstTab = this.IsMultiRow ? 0 : Math.Max(0, Math.Min(this.firstTab, this.GetLastFirstTab(heights, spacing, area)));
 				int x = 0, y = 0;
 				for (int i = this.firstTab; i < visible.Count; i++)
@@ -519,6 +519,13 @@ namespace Infragistics.Win.UltraWinTabControl
 					continue;
 				}
 				break;
+			}
+			// The bottom orientations put each column's tabs at its far end, next to the buttons (a column is a row turned).
+			if (this.TabOrientation == Infragistics.Win.UltraWinTabs.TabOrientation.LeftBottom || this.TabOrientation == Infragistics.Win.UltraWinTabs.TabOrientation.RightBottom)
+			{
+				Transpose(items);
+				MoveRight(items, item => Math.Max(0, area - items.Where(other => other.Bounds.Y == item.Bounds.Y).Max(other => other.Bounds.Right)));
+				Transpose(items);
 			}
 			if (this.IsMultiRow)
 			{

@@ -480,9 +480,11 @@ namespace Infragistics.Win.UltraWinTree
 		/// <summary>The shown node whose line holds the point, or null.</summary>
 		public UltraTreeNode GetNodeFromPoint(int x, int y)
 		{
-			if (x < 0 || x >= this.ClientSize.Width)
+			List<UltraTreeNode> visible = this.GetVisibleNodes();
+			// The scroll bars lie beside and below the nodes' lines: a point on them is on no node.
+			if (x < 0 || x >= this.NodeAreaWidth || y >= this.ViewHeight)
 				return null;
-			foreach (UltraTreeNode node in this.GetVisibleNodes())
+			foreach (UltraTreeNode node in visible)
 			{
 				if (y >= node.Bounds.Top && y < node.Bounds.Bottom)
 					return node;

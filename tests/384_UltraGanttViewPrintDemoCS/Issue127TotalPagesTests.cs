@@ -1,0 +1,66 @@
+using System.Collections.Generic;
+using System.Drawing;
+using System.Drawing.Printing;
+using System.Linq;
+using System.Reflection;
+using System.Windows.Forms;
+using Infragistics.Win.UltraWinEditors;
+using Infragistics.Win.UltraWinGanttView;
+using Xunit;
+
+namespace UltraGanttViewPrintDemo_CS.Tests
+{
+    /// <summary>Issue 127: "[Total Pages]" in the legend's text prints the number of pages.</summary>
+    public class Issue127TotalPagesTests
+    {
+        private const BindingFlags Instance = BindingFlags.Instance | BindingFlags.NonPublic | BindingFlags.Public;
+
+        /// <summary>Prints the document on 850 x 1100 pages and returns each page's legend line (below the tasks, above the bottom margin) as pixels.</summary>
+        private static List<int[]> PrintLegends(UltraGanttViewPrintDocument document)
+        {
+            typeof(PrintDocument).GetMethod("OnBeginPrint", Instance).Invoke(document, new object[] { new PrintEventArgs() });
+            List<int[]> legends = new List<int[]>();
+            PrintPageEventArgs e;
+            do
+            {
+                using (Bitmap page = new Bitmap(850, 1100))
+                using (Graphics g = Graphics.FromImage(page))
+                {
+                    g.Clear(Color.White);
+                    e = new PrintPageEventArgs(g, new Rectangle(100, 100, 650, 900), new Rectangle(0, 0, 850, 1100), new PageSettings());
+                    typeof(PrintDocument).GetMethod("OnPrintPage", Instance).Invoke(document, new object[] { e });
+                    legends.Add(Enumerable.Range(970, 30).SelectMany(y => Enumerable.Range(100, 650).Select(x => page.GetPixel(x, y).ToArgb())).ToArray());
+                }
+            }
+            while (e.HasMorePages && legends.Count < 20);
+            return legends;
+        }
+
+        [Fact]
+        public void TotalPagesInTheCenterText_PrintsWhatPageNumberPrintsOnTheLastPage()
+        {
+            var form = new frmGanttViewPrintDemo();
+            try
+            {
+                form.Show();
+                Application.DoEvents();
+                var document = (UltraGanttViewPrintDocument)typeof(frmGanttViewPrintDemo).GetField("ultraGanttViewPrintDocument1", Instance).GetValue(form);
+                var center = (UltraComboEditor)typeof(frmGanttViewPrintDemo).GetField("cmbTextCenter", Instance).GetValue(form);
+                center.SelectedIndex = 4; // [Total Pages]
+                List<int[]> total = PrintLegends(document);
+                center.SelectedIndex = 2; // [Page #]
+                List<int[]> number = PrintLegends(document);
+
+                // Two pages: "2" on both with [Total Pages]; [Page #] prints "1" on the first and "2" on the last.
+                Assert.Equal(2, total.Count);
+                Assert.Equal(number[1], total[1]);
+                Assert.Equal(total[1], total[0]);
+                Assert.NotEqual(number[0], total[0]);
+            }
+            finally
+            {
+                form.Close();
+            }
+        }
+    }
+}
