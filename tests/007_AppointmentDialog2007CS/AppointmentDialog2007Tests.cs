@@ -42,7 +42,7 @@ namespace AppointmentDialog2007CS.Tests
             return Application.OpenForms.OfType<AppointmentDialog2007>().Single();
         }
 
-        private static T Find<T>(Form form, string name) where T : Control
+        internal static T Find<T>(Form form, string name) where T : Control
         {
             return (T)form.Controls.Find(name, true).Single();
         }

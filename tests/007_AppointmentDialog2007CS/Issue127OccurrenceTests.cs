@@ -32,7 +32,7 @@ namespace AppointmentDialog2007CS.Tests
         {
             AppointmentDialog2007 dialog = Issue117OccurrenceReminderTests.OpenOccurrence(this.dayView, d => { });
             Appointment occurrence = Issue117OccurrenceReminderTests.Initial(dialog);
-            ((UltraTextEditor)dialog.Controls.Find("txtSubject", true).Single()).Text = "Dentist";
+            AppointmentDialog2007Tests.Find<UltraTextEditor>(dialog, "txtSubject").Text = "Dentist";
             AppointmentDialog2007Tests.Click(dialog, "Event_Actions_Save");
             using (System.Drawing.Bitmap bitmap = new System.Drawing.Bitmap(this.dayView.Width, this.dayView.Height))
                 this.dayView.DrawToBitmap(bitmap, new System.Drawing.Rectangle(System.Drawing.Point.Empty, bitmap.Size));

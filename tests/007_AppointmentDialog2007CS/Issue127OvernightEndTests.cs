@@ -29,8 +29,8 @@ namespace AppointmentDialog2007CS.Tests
             appointment.EndDateTime = day.AddDays(1).AddHours(8);
 
             calendar.DisplayAppointmentDialog(appointment);
-            Control endDate = Application.OpenForms.OfType<AppointmentDialog2007>().Single().Controls.Find("dtpEndTime", true).Single();
-            Assert.Equal(day.AddDays(1), ((UltraCalendarCombo)endDate).Value);
+            AppointmentDialog2007 dialog = Application.OpenForms.OfType<AppointmentDialog2007>().Single();
+            Assert.Equal(day.AddDays(1), AppointmentDialog2007Tests.Find<UltraCalendarCombo>(dialog, "dtpEndTime").Value);
         }
     }
 }

@@ -1,6 +1,5 @@
 using System;
 using Rectangle = System.Drawing.Rectangle;
-using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
 using Infragistics.Win.DataVisualization;
@@ -11,11 +10,6 @@ namespace Infragistics.Samples.Tests
     // Issue 126 (item 1): the linear gauge's needle follows a drag to the value under the pointer only while dragging is enabled, and the whole 0-10 scale lies in the part of the form that shows.
     public class Issue126LinearNeedleDragTests
     {
-        private static T Find<T>(Form form, string name) where T : Control
-        {
-            return (T)form.Controls.Find(name, true).Single();
-        }
-
         private static void Mouse(UltraLinearGauge gauge, string name, int x, int y)
         {
             MethodInfo method = typeof(Control).GetMethod(name, BindingFlags.Instance | BindingFlags.NonPublic);
@@ -40,7 +34,7 @@ namespace Infragistics.Samples.Tests
             {
                 form.Show();
                 Application.DoEvents();
-                UltraLinearGauge gauge = Find<UltraLinearGauge>(form, "ultraLinearGauge1");
+                UltraLinearGauge gauge = SampleFormTests.Find<UltraLinearGauge>(form, "ultraLinearGauge1");
                 gauge.IsNeedleDraggingEnabled = false;
                 DragNeedleFromOneToNine(gauge);
                 Assert.Equal(1.0, gauge.Value);
@@ -57,7 +51,7 @@ namespace Infragistics.Samples.Tests
             {
                 form.Show();
                 Application.DoEvents();
-                Control gaugeControl = Find<UltraLinearGauge>(form, "ultraLinearGauge1"), splitterControl = Find<Control>(form, "SplitterRight");
+                Control gaugeControl = SampleFormTests.Find<UltraLinearGauge>(form, "ultraLinearGauge1"), splitterControl = SampleFormTests.Find<Control>(form, "SplitterRight");
                 Rectangle gauge = gaugeControl.RectangleToScreen(gaugeControl.ClientRectangle), splitter = splitterControl.RectangleToScreen(splitterControl.ClientRectangle);
                 Assert.True(gauge.Width > 0 && gauge.Right <= splitter.Left, gauge + " reaches under the splitter at " + splitter);
             }

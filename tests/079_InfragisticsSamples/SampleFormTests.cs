@@ -9,7 +9,7 @@ namespace Infragistics.Samples.Tests
 {
     public class SampleFormTests
     {
-        private static T Find<T>(Form form, string name) where T : Control
+        internal static T Find<T>(Form form, string name) where T : Control
         {
             return (T)form.Controls.Find(name, true).Single();
         }

@@ -1,6 +1,4 @@
-Imports System.Reflection
 Imports Infragistics.Samples
-Imports Infragistics.Win.DataVisualization
 Imports Infragistics.Win.UltraWinEditors
 Imports Xunit
 
@@ -12,13 +10,13 @@ Public Class Issue126LabelRedrawTests
         Using form As New SamplesForm()
             form.Show()
             Application.DoEvents()
-            Dim gauge = DirectCast(GetType(SamplesForm).GetField("ultraRadialGauge", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form), UltraRadialGauge)
+            Dim gauge = SamplesFormTests.FindGauge(form)
             Dim redrawn = False
             AddHandler gauge.Invalidated, Sub() redrawn = True
-            DirectCast(form.Controls.Find("utbLabelInterval", True).Single(), UltraTrackBar).Value = 30
+            SamplesFormTests.Find(Of UltraTrackBar)(form, "utbLabelInterval").Value = 30
             Assert.True(redrawn)
             redrawn = False
-            DirectCast(form.Controls.Find("utbLabelExtent", True).Single(), UltraTrackBar).Value = 40
+            SamplesFormTests.Find(Of UltraTrackBar)(form, "utbLabelExtent").Value = 40
             Assert.True(redrawn)
             form.Close()
         End Using

@@ -5,11 +5,11 @@ Imports Xunit
 
 Public Class SamplesFormTests
 
-    Private Shared Function Find(Of T As Control)(form As Form, name As String) As T
+    Friend Shared Function Find(Of T As Control)(form As Form, name As String) As T
         Return DirectCast(form.Controls.Find(name, True).Single(), T)
     End Function
 
-    Private Shared Function FindGauge(parent As Control) As UltraRadialGauge
+    Friend Shared Function FindGauge(parent As Control) As UltraRadialGauge
         For Each child As Control In parent.Controls
             Dim gauge = TryCast(child, UltraRadialGauge)
             If gauge Is Nothing Then gauge = FindGauge(child)

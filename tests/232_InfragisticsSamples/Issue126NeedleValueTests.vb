@@ -1,6 +1,4 @@
-Imports System.Reflection
 Imports Infragistics.Samples
-Imports Infragistics.Win.DataVisualization
 Imports Infragistics.Win.UltraWinEditors
 Imports Xunit
 
@@ -12,8 +10,8 @@ Public Class Issue126NeedleValueTests
         Using form As New SamplesForm()
             form.Show()
             Application.DoEvents()
-            Dim gauge = DirectCast(GetType(SamplesForm).GetField("ultraRadialGauge", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form), UltraRadialGauge)
-            DirectCast(form.Controls.Find("utbNeedleValue", True).Single(), UltraTrackBar).Value = 50
+            Dim gauge = SamplesFormTests.FindGauge(form)
+            SamplesFormTests.Find(Of UltraTrackBar)(form, "utbNeedleValue").Value = 50
             Using face As New Bitmap(gauge.Width, gauge.Height)
                 gauge.DrawToBitmap(face, gauge.ClientRectangle)
                 Dim radius = Math.Min(gauge.Width, gauge.Height) / 2.0F - 4

@@ -30,7 +30,7 @@ public class CalendarLookTests
 		return Rectangle.Empty;
 	}
 
-	private static void Run(Action<Form1, UltraMonthViewMulti> test)
+	internal static void Run(Action<Form1, UltraMonthViewMulti> test)
 	{
 		Form1 form = new Form1();
 		try

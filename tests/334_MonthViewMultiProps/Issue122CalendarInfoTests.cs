@@ -8,7 +8,7 @@ using Xunit;
 
 public class Issue122CalendarInfoTests
 {
-	private static void Press(Control target, DayUIElement day, MouseButtons button)
+	internal static void Press(Control target, DayUIElement day, MouseButtons button)
 	{
 		typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(target, new object[] { new MouseEventArgs(button, 1, day.Rect.X + day.Rect.Width / 2, day.Rect.Y + day.Rect.Height / 2, 0) });
 	}

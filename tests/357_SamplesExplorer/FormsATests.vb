@@ -24,19 +24,19 @@ Public Class FormsATests
     End Function
 
     ''' <summary>The appearance picker the form opened (shown, not modal), closed by the caller.</summary>
-    Private Shared Function OpenPicker() As frmAppearancePicker
+    Friend Shared Function OpenPicker() As frmAppearancePicker
         Return Application.OpenForms.OfType(Of frmAppearancePicker)().Last()
     End Function
 
     ''' <summary>Ends a shown context menu (Mono's menu tracker; Escape doesn't reach it here).</summary>
-    Private Shared Sub CloseContextMenu(ByVal menu As Menu)
+    Friend Shared Sub CloseContextMenu(ByVal menu As Menu)
         Dim tracker As Object = GetType(Menu).GetField("tracker", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(menu)
         If tracker IsNot Nothing Then
             tracker.GetType().GetMethod("Deactivate", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, Type.EmptyTypes, Nothing).Invoke(tracker, Nothing)
         End If
     End Sub
 
-    Private Shared Sub ClosePickers()
+    Friend Shared Sub ClosePickers()
         For Each picker As frmAppearancePicker In Application.OpenForms.OfType(Of frmAppearancePicker)().ToList()
             picker.Dispose()
         Next

@@ -1,6 +1,5 @@
 Imports System.Drawing
 Imports System.Linq
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinGrid
@@ -23,25 +22,20 @@ Public Class Issue125AppearancesTests
             Dim pick = Sub(context As Object, type As Type, item As MenuItem)
                            Dim rect As Rectangle = grid.DisplayLayout.UIElement.GetDescendant(type, context).Rect
                            ' The menu's Show runs its own loop: a thread posts its closing to the form.
-                           Using closer As New System.Threading.Timer(Sub(state) form.BeginInvoke(New Action(Sub()
-                                                                                                                   Dim tracker As Object = GetType(Menu).GetField("tracker", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form.ContextMenu1)
-                                                                                                                   If tracker IsNot Nothing Then tracker.GetType().GetMethod("Deactivate", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, Type.EmptyTypes, Nothing).Invoke(tracker, Nothing)
-                                                                                                               End Sub)), Nothing, 500, System.Threading.Timeout.Infinite)
+                           Using closer As New System.Threading.Timer(Sub(state) form.BeginInvoke(New Action(Sub() FormsATests.CloseContextMenu(form.ContextMenu1))), Nothing, 500, System.Threading.Timeout.Infinite)
                                Invoke(form, "gridAppearances_MouseDown", grid, New MouseEventArgs(MouseButtons.Right, 1, rect.X + rect.Width \ 2, rect.Y + rect.Height \ 2, 0))
                            End Using
                            Assert.True(item.Enabled, item.Text)
                            item.PerformClick()
                            redrawn = False
-                           DirectCast(Application.OpenForms.OfType(Of frmAppearancePicker)().Last().propertyGrid.SelectedObject, Infragistics.Win.Appearance).BackColor = Color.Orange
+                           DirectCast(FormsATests.OpenPicker().propertyGrid.SelectedObject, Infragistics.Win.Appearance).BackColor = Color.Orange
                            Assert.True(redrawn, item.Text)
                        End Sub
             pick(grid.DisplayLayout.Bands(0).Columns("LastName").Header, GetType(HeaderUIElement), form.mnuHeaderAppearance)
             pick(grid.Rows(1), GetType(RowAutoPreviewUIElement), form.mnuRowPreviewAppearance)
             pick(grid.Rows(1), GetType(RowSelectorUIElement), form.mnuRowSelectorAppearance)
         Finally
-            For Each picker As frmAppearancePicker In Application.OpenForms.OfType(Of frmAppearancePicker)().ToList()
-                picker.Dispose()
-            Next
+            FormsATests.ClosePickers()
             explorer.Dispose()
         End Try
     End Sub

@@ -7,7 +7,7 @@ Imports Xunit
 
 Public Class Form1Tests
 
-    Private Shared Sub Run(test As Action(Of Form1))
+    Friend Shared Sub Run(test As Action(Of Form1))
         Dim form As New Form1()
         Try
             form.Show()
@@ -171,7 +171,7 @@ Public Class Form1Tests
     End Sub
 
     ' A left click on the tab control at the point.
-    Private Shared Sub ClickAt(tabs As UltraTabControl, x As Integer, y As Integer)
+    Friend Shared Sub ClickAt(tabs As UltraTabControl, x As Integer, y As Integer)
         GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tabs, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
     End Sub
 

@@ -44,8 +44,9 @@ namespace UltraGanttViewPrintDemo_CS.Tests
             get { return this.Part<UltraGanttViewPrintDocument>("ultraGanttViewPrintDocument1"); }
         }
 
-        /// <summary>Prints the document as printing does (begin, then pages until none is left) on 850 x 1100 pages; returns the pages' HasMorePages.</summary>
-        private static List<bool> PrintPages(UltraGanttViewPrintDocument document)
+        /// <summary>Prints the document as printing does (begin, then pages until none is left) on 850 x 1100 pages, handing each printed page
+        /// to printed if given; returns the pages' HasMorePages.</summary>
+        internal static List<bool> PrintPages(UltraGanttViewPrintDocument document, Action<Bitmap> printed = null)
         {
             typeof(PrintDocument).GetMethod("OnBeginPrint", Instance).Invoke(document, new object[] { new PrintEventArgs() });
             List<bool> pages = new List<bool>();
@@ -56,6 +57,8 @@ namespace UltraGanttViewPrintDemo_CS.Tests
                 {
                     PrintPageEventArgs e = new PrintPageEventArgs(g, new Rectangle(100, 100, 650, 900), new Rectangle(0, 0, 850, 1100), new PageSettings());
                     typeof(PrintDocument).GetMethod("OnPrintPage", Instance).Invoke(document, new object[] { e });
+                    if (printed != null)
+                        printed(page);
                     pages.Add(e.HasMorePages);
                 }
             }

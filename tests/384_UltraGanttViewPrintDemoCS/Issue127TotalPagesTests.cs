@@ -1,6 +1,4 @@
 using System.Collections.Generic;
-using System.Drawing;
-using System.Drawing.Printing;
 using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
@@ -15,24 +13,11 @@ namespace UltraGanttViewPrintDemo_CS.Tests
     {
         private const BindingFlags Instance = BindingFlags.Instance | BindingFlags.NonPublic | BindingFlags.Public;
 
-        /// <summary>Prints the document on 850 x 1100 pages and returns each page's legend line (below the tasks, above the bottom margin) as pixels.</summary>
+        /// <summary>Prints the document and returns each page's legend line (below the tasks, above the bottom margin) as pixels.</summary>
         private static List<int[]> PrintLegends(UltraGanttViewPrintDocument document)
         {
-            typeof(PrintDocument).GetMethod("OnBeginPrint", Instance).Invoke(document, new object[] { new PrintEventArgs() });
             List<int[]> legends = new List<int[]>();
-            PrintPageEventArgs e;
-            do
-            {
-                using (Bitmap page = new Bitmap(850, 1100))
-                using (Graphics g = Graphics.FromImage(page))
-                {
-                    g.Clear(Color.White);
-                    e = new PrintPageEventArgs(g, new Rectangle(100, 100, 650, 900), new Rectangle(0, 0, 850, 1100), new PageSettings());
-                    typeof(PrintDocument).GetMethod("OnPrintPage", Instance).Invoke(document, new object[] { e });
-                    legends.Add(Enumerable.Range(970, 30).SelectMany(y => Enumerable.Range(100, 650).Select(x => page.GetPixel(x, y).ToArgb())).ToArray());
-                }
-            }
-            while (e.HasMorePages && legends.Count < 20);
+            GanttViewPrintDemoTests.PrintPages(document, page => legends.Add(Enumerable.Range(970, 30).SelectMany(y => Enumerable.Range(100, 650).Select(x => page.GetPixel(x, y).ToArgb())).ToArray()));
             return legends;
         }
 

@@ -364,12 +364,7 @@ namespace Infragistics.Win.UltraWinGrid
 		public Appearance Appearance
 		{
 			get { return this.appearance ?? (this.Appearance = new Appearance()); }
-			set
-			{
-				this.appearance = value;
-				if (value != null)
-					value.Changed += (sender, e) => { if (this.Grid != null) this.Grid.Invalidate(); };
-			}
+			set { this.appearance = this.Redrawn(value); }
 		}
 		private Appearance appearance;
 		/// <summary>The row's own spacing above it where set, else its band's, else the layout's override setting.</summary>

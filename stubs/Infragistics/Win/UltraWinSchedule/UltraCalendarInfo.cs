@@ -496,7 +496,8 @@ namespace Infragistics.Win.UltraWinSchedule
 					}
 					string oldSubject = appointment.Subject, oldDescription = appointment.Description;
 					System.DateTime oldStart = appointment.StartDateTime, oldEnd = appointment.EndDateTime;
-					AppointmentRecurrence series = appointment.RecurringAppointmentRoot == null ? null : appointment.RecurringAppointmentRoot.Recurrence;
+					Appointment root = appointment.RecurringAppointmentRoot;
+					AppointmentRecurrence series = root == null ? null : root.Recurrence;
 					bool wasVariance = series != null && series.Variances.Contains(appointment);
 					appointment.Subject = subject.Text;
 					appointment.Description = description.Text;
@@ -508,9 +509,8 @@ namespace Infragistics.Win.UltraWinSchedule
 					this.OnValidateAppointment(validate);
 					if (!string.IsNullOrEmpty(validate.Message))
 						System.Windows.Forms.MessageBox.Show(dialog, validate.Message);
-					Appointment root = appointment.RecurringAppointmentRoot;
-					if (validate.SaveChanges && root != null && root.Recurrence != null && !root.Recurrence.Variances.Contains(appointment))
-						root.Recurrence.Variances.Add(appointment);
+					if (validate.SaveChanges && series != null && !series.Variances.Contains(appointment))
+						series.Variances.Add(appointment);
 					else if (validate.SaveChanges && root == null && !this.Appointments.Contains(appointment))
 						this.Appointments.Add(appointment);
 					else if (!validate.SaveChanges)
