@@ -111,6 +111,9 @@ Public Class FrmGradientsTests
             form.cboAppearance.Text = "DayAppearance"
             form.cboBackGradientStyle.SelectedItem = GradientStyle.Vertical
             form.cmdApply.PerformClick()
+            ' Today is active and selected, and it stands in the first column on a Sunday.
+            form.UltraCalendarInfo1.ActiveDay = Nothing
+            form.UltraCalendarInfo1.SelectedDateRanges.Clear()
             For Each view As Control In New Control() {form.UltraMonthViewSingle1, form.UltraWeekView1}
                 Using picture As New Bitmap(view.ClientSize.Width, view.ClientSize.Height)
                     Using g = Graphics.FromImage(picture)

@@ -95,6 +95,8 @@ public class FrmFiltersTests
 		{
 			UltraTabControl samples = Field<UltraTabControl>(form, "tabControlDrawFilters"), views = Field<UltraTabControl>(form, "tabControlDayAndTimeSlot");
 			samples.SelectedTab = samples.Tabs["dayAndTimeSlot"];
+			// The day view shows today, which has working hours only on a working day.
+			Field<UltraDayView>(form, "dayVwDayAndTimeSlot").CalendarInfo.DaysOfWeek[DateTime.Today.DayOfWeek].IsWorkDay = true;
 			Application.DoEvents();
 			Assert.Contains(Color.AntiqueWhite.ToArgb(), Drawn(Field<UltraDayView>(form, "dayVwDayAndTimeSlot"), 1000));
 			views.SelectedTab = views.Tabs["Week"];
