@@ -103,11 +103,10 @@ namespace MyFinances.DataAccess
                 // Records are spread one per month ending at today, so twelve records cover today
                 // back to eleven months ago; the original dates only set the order. With more than
                 // twelve records the later ones fall in future months.
-                DateTime netWorthIterator = DateTime.Today.AddMonths(-11);
+                int netWorthMonth = -11;
                 foreach (NetWorth netWorth in netWorthHistory)
                 {
-                    netWorth.Date = netWorthIterator;
-                    netWorthIterator = netWorthIterator.AddMonths(1);
+                    netWorth.Date = DateTime.Today.AddMonths(netWorthMonth++);
                 }
 
                 netWorthHistories.Add(netWorthHistory);

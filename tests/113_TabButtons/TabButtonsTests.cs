@@ -11,13 +11,13 @@ namespace TabButtons.Tests
 {
     public class TabButtonsTests
     {
-        private static T Find<T>(Form form, string name) where T : Control
+        internal static T Find<T>(Form form, string name) where T : Control
         {
             return (T)form.Controls.Find(name, true).Single();
         }
 
         // A click on the tab control's new tab button.
-        private static void ClickNewTabButton(UltraTabControl tabs)
+        internal static void ClickNewTabButton(UltraTabControl tabs)
         {
             Rectangle button = (Rectangle)typeof(UltraTabControlBase).GetProperty("NewTabButtonRectangle", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(tabs);
             Point middle = new Point(button.X + button.Width / 2, button.Y + button.Height / 2);

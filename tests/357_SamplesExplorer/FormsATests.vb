@@ -826,7 +826,8 @@ Public Class FormsATests
             Dim departureCity As Infragistics.Win.UltraWinEditors.UltraOptionSet = Field(Of Infragistics.Win.UltraWinEditors.UltraOptionSet)(form, "optDepartureCity")
             departureCity.Value = True
             Assert.Equal(Infragistics.Win.DefaultableBoolean.True, columns("Departure_City").Header.FixOnRight)
-            ' The columns fixed on the right (Comments is by default) stand at the grid's right edge, in order.
+            ' The columns fixed on the right (Comments is by default) stand at the grid's right edge, in order, while their headers are fixed.
+            columns("Departure_City").Header.Fixed = True
             grid.Refresh()
             Dim comments As Rectangle = columns("Comments").Header.GetUIElement().Rect
             Assert.Equal(grid.ClientSize.Width, comments.Right)

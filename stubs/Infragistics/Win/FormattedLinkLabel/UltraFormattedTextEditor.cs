@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): an editor showing formatted text (its markup as typed); unless ReadOnly, a click edits it in a text box laid over it.
+// Stand-in for the vendor control library (not its code): a framed editor showing formatted text (its markup as typed) between its editor buttons; unless ReadOnly, a click edits it in a text box laid over it.
 using System;
 
 namespace Infragistics.Win.FormattedLinkLabel
@@ -27,6 +27,19 @@ namespace Infragistics.Win.FormattedLinkLabel
 				this.ValueChanged(this, EventArgs.Empty);
 		}
 
+		/// <summary>The editor has a frame, like the other editors.</summary>
+		public UltraFormattedTextEditor()
+		{
+			base.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D;
+		}
+
+		/// <summary>The editor buttons show on the control once it is made; the text keeps to the room between them.</summary>
+		protected override void OnHandleCreated(EventArgs e)
+		{
+			base.OnHandleCreated(e);
+			Infragistics.Win.UltraWinEditors.EditorButtonStrip.Show(this, this.ButtonsLeft, this.ButtonsRight, 0);
+		}
+
 		private System.Windows.Forms.TextBox editor;
 
 		/// <summary>Edits the value in a multiline text box over the editor: each change is the value, leaving the box ends the edit.</summary>
@@ -35,7 +48,10 @@ namespace Infragistics.Win.FormattedLinkLabel
 			base.OnClick(e);
 			if (this.ReadOnly || !this.Enabled || this.editor != null)
 				return;
-			this.editor = new System.Windows.Forms.TextBox { Multiline = true, AcceptsReturn = true, Dock = System.Windows.Forms.DockStyle.Fill, Text = this.Text };
+			this.editor = new System.Windows.Forms.TextBox { Multiline = true, AcceptsReturn = true, Text = this.Text };
+			// The box fills the room inside the padding (between the editor buttons).
+			this.editor.Bounds = new System.Drawing.Rectangle(this.Padding.Left, 0, this.ClientSize.Width - this.Padding.Horizontal, this.ClientSize.Height);
+			this.editor.Anchor = System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Bottom | System.Windows.Forms.AnchorStyles.Left | System.Windows.Forms.AnchorStyles.Right;
 			this.editor.TextChanged += (sender, args) => this.Text = this.editor.Text;
 			this.editor.Leave += (sender, args) =>
 			{

@@ -97,6 +97,9 @@ namespace Infragistics.Win.UltraWinEditors
 				KeepTextBetween(strip, (TextBoxBase)strip.Owner);
 			else if (strip.Owner is UpDownBase)
 				KeepTextBetween((UpDownBase)strip.Owner);
+			else if (strip.Owner is Label)
+				// A label (the formatted text editor) draws its text, and puts its edit box, inside its padding.
+				strip.Owner.Padding = new Padding(strip.LeftEdge + strip.LeftTaken, 0, strip.Owner.ClientSize.Width - strip.RightEdge + strip.RightTaken, 0);
 			else
 				KeepTextBetween(strip);
 			strip.Owner.Invalidate();

@@ -5,7 +5,8 @@
 // rows), a splitter, and on the right a chart: a header of days in the
 // additional interval's header text format, each day ColumnWidth wide, and a bar a task (its percent complete inside, a bracket for a
 // summary task, a diamond for a milestone, an arrow at its deadline, its BarTextRight text after it, lines to its predecessors); bars
-// are dragged (moved, resized, percent complete) as AllowedDragActions and the task settings allow. It repaints when its tasks or
+// are dragged (moved, resized, percent complete) as AllowedDragActions and the task settings allow. Rows that don't fit scroll, grid and
+// chart together, by a vertical bar and the wheel. It repaints when its tasks or
 // settings change (checked when the application is idle).
 using System;
 using System.Collections.Generic;
@@ -45,6 +46,8 @@ namespace Infragistics.Win.UltraWinGanttView
 			this.BackColor = SystemColors.Window;
 			this.scroll.Scroll += (sender, e) => this.Invalidate();
 			this.Controls.Add(this.scroll);
+			this.rowScroll.Scroll += (sender, e) => this.Invalidate();
+			this.Controls.Add(this.rowScroll);
 			Application.Idle += this.OnIdle;
 		}
 
@@ -62,6 +65,8 @@ namespace Infragistics.Win.UltraWinGanttView
 		private const int SelectorWidth = 18, SplitterWidth = 4, Indent = 14;
 
 		private readonly HScrollBar scroll = new HScrollBar();
+		// The rows' scroll bar: its value is the first row shown, grid and chart alike; it shows while the rows and a blank row under them don't fit.
+		private readonly VScrollBar rowScroll = new VScrollBar { Visible = false };
 		private int gridWidth = -1;
 		private Task selected;
 		private string drawnState;
@@ -91,6 +96,12 @@ namespace Infragistics.Win.UltraWinGanttView
 		private int ChartLeft
 		{
 			get { return this.GridWidth + SplitterWidth; }
+		}
+
+		/// <summary>The top of the shown row (scrolled by the rows' scroll bar).</summary>
+		private int RowTop(int row)
+		{
+			return this.HeaderHeight + (row - this.rowScroll.Value) * this.RowHeight;
 		}
 
 		private int DayWidth
@@ -209,7 +220,7 @@ namespace Infragistics.Win.UltraWinGanttView
 		private Rectangle BarOf(Task task, int row)
 		{
 			int height = this.TimelineSettings.BarSettings.BarHeight > 0 ? this.TimelineSettings.BarSettings.BarHeight : 10;
-			int top = this.HeaderHeight + row * this.RowHeight + (this.RowHeight - height) / 2;
+			int top = this.RowTop(row) + (this.RowHeight - height) / 2;
 			int left = this.XOf(task.StartDateTime);
 			return new Rectangle(left, top, Math.Max(1, this.XOf(task.EndDateTime) - left), height);
 		}
@@ -285,8 +296,9 @@ namespace Infragistics.Win.UltraWinGanttView
 		protected override void OnLayout(LayoutEventArgs levent)
 		{
 			base.OnLayout(levent);
-			int height = SystemInformation.HorizontalScrollBarHeight;
-			this.scroll.Bounds = new Rectangle(this.ChartLeft, this.ClientSize.Height - height, Math.Max(0, this.ClientSize.Width - this.ChartLeft), height);
+			int height = SystemInformation.HorizontalScrollBarHeight, width = this.rowScroll.Visible ? SystemInformation.VerticalScrollBarWidth : 0;
+			this.scroll.Bounds = new Rectangle(this.ChartLeft, this.ClientSize.Height - height, Math.Max(0, this.ClientSize.Width - this.ChartLeft - width), height);
+			this.rowScroll.Bounds = new Rectangle(this.ClientSize.Width - width, this.HeaderHeight, width, Math.Max(0, this.ClientSize.Height - height - this.HeaderHeight));
 		}
 
 		protected override void OnPaint(PaintEventArgs e)
@@ -304,6 +316,15 @@ namespace Infragistics.Win.UltraWinGanttView
 			int span = Math.Max(days, (int)((all.Count > 0 ? all.Max(t => t.EndDateTime) : this.Origin).Date - this.Origin).TotalDays + 8);
 			this.scroll.Maximum = Math.Max(0, span);
 			this.scroll.LargeChange = Math.Max(1, days - 1);
+			int fit = Math.Max(1, (this.ClientSize.Height - SystemInformation.HorizontalScrollBarHeight - header) / rowHeight);
+			if (this.rowScroll.Visible != rows.Count + 1 > fit)
+			{
+				this.rowScroll.Visible = rows.Count + 1 > fit;
+				this.PerformLayout();
+			}
+			this.rowScroll.Maximum = rows.Count;
+			this.rowScroll.LargeChange = fit;
+			this.rowScroll.Value = Math.Max(0, Math.Min(this.rowScroll.Value, rows.Count + 1 - fit));
 			g.SetClip(new Rectangle(chartLeft, 0, Math.Max(0, this.ClientSize.Width - chartLeft), this.ClientSize.Height));
 			DateTime first = this.FirstShownDay;
 			for (int d = 0; d < days; d++)
@@ -330,6 +351,7 @@ namespace Infragistics.Win.UltraWinGanttView
 			for (int r = 0; r < rows.Count; r++)
 				rowOf[rows[r].Key] = r;
 			int percentHeight = this.TimelineSettings.BarSettings.PercentCompleteBarHeight > 0 ? this.TimelineSettings.BarSettings.PercentCompleteBarHeight : 4;
+			g.SetClip(new Rectangle(chartLeft, header, Math.Max(0, this.ClientSize.Width - chartLeft), Math.Max(0, this.ClientSize.Height - header)));
 			for (int r = 0; r < rows.Count; r++)
 			{
 				Task task = rows[r].Key;
@@ -363,12 +385,12 @@ namespace Infragistics.Win.UltraWinGanttView
 				if (task.Deadline != DateTime.MinValue)
 				{
 					// A deadline: a green arrow pointing down at its day's end.
-					int x = this.XOf(task.Deadline.Date.AddDays(1)), y = header + r * rowHeight + 2;
+					int x = this.XOf(task.Deadline.Date.AddDays(1)), y = this.RowTop(r) + 2;
 					g.FillPolygon(Brushes.Green, new[] { new Point(x - 5, y), new Point(x + 5, y), new Point(x, y + 6) });
 				}
 				string text = this.BarText(task);
 				if (text.Length > 0)
-					TextRenderer.DrawText(g, text, this.Font, new Rectangle(right + 4, header + r * rowHeight, 400, rowHeight), this.ForeColor, flags);
+					TextRenderer.DrawText(g, text, this.Font, new Rectangle(right + 4, this.RowTop(r), 400, rowHeight), this.ForeColor, flags);
 			}
 			foreach (KeyValuePair<Task, int> row in rows)
 				foreach (TaskDependency dependency in row.Key.Dependencies)
@@ -410,10 +432,10 @@ namespace Infragistics.Win.UltraWinGanttView
 						g.FillRectangle(SystemBrushes.ControlDark, SelectorWidth - 3, 0, 2, header);
 				}
 			}
-			for (int r = 0; r < rows.Count; r++)
+			for (int r = this.rowScroll.Value; r < rows.Count; r++)
 			{
 				Task task = rows[r].Key;
-				int y = header + r * rowHeight;
+				int y = this.RowTop(r);
 				Rectangle selector = new Rectangle(0, y, SelectorWidth, rowHeight);
 				g.FillRectangle(SystemBrushes.Control, selector);
 				g.DrawRectangle(SystemPens.ControlDark, 0, y, SelectorWidth - 1, rowHeight - 1);
@@ -495,7 +517,7 @@ namespace Infragistics.Win.UltraWinGanttView
 		{
 			if (point.Y < this.HeaderHeight)
 				return -1;
-			int row = (point.Y - this.HeaderHeight) / this.RowHeight;
+			int row = (point.Y - this.HeaderHeight) / this.RowHeight + this.rowScroll.Value;
 			return row < this.ShownRows().Count ? row : -1;
 		}
 
@@ -603,6 +625,17 @@ namespace Infragistics.Win.UltraWinGanttView
 			this.Invalidate();
 		}
 
+		/// <summary>The wheel scrolls the rows (three a notch) while they don't fit.</summary>
+		protected override void OnMouseWheel(MouseEventArgs e)
+		{
+			base.OnMouseWheel(e);
+			if (!this.rowScroll.Visible)
+				return;
+			int last = this.rowScroll.Maximum - this.rowScroll.LargeChange + 1;
+			this.rowScroll.Value = Math.Max(0, Math.Min(last, this.rowScroll.Value - e.Delta / 120 * 3));
+			this.Invalidate();
+		}
+
 		protected override void OnMouseUp(MouseEventArgs e)
 		{
 			base.OnMouseUp(e);
@@ -649,7 +682,7 @@ namespace Infragistics.Win.UltraWinGanttView
 			Task task = this.ShownRows()[row].Key;
 			string field = Fields[column];
 			string text = field == "Duration" ? task.Duration.TotalDays.ToString("0.##") : field == "PercentComplete" ? task.PercentComplete.ToString() : field == "Deadline" && task.Deadline == DateTime.MinValue ? string.Empty : this.CellText(task, field, this.AllTasks());
-			this.editor = new TextBox { Bounds = new Rectangle(left, this.HeaderHeight + row * this.RowHeight, Widths[column], this.RowHeight), Text = text, Tag = new KeyValuePair<Task, string>(task, field) };
+			this.editor = new TextBox { Bounds = new Rectangle(left, this.RowTop(row), Widths[column], this.RowHeight), Text = text, Tag = new KeyValuePair<Task, string>(task, field) };
 			this.editor.KeyDown += (sender, args) =>
 			{
 				if (args.KeyCode == Keys.Enter || args.KeyCode == Keys.Escape)

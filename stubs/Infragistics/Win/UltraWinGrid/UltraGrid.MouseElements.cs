@@ -158,7 +158,7 @@ namespace Infragistics.Win.UltraWinGrid
 			return band.Override.RowSelectorNumberStyle != RowSelectorNumberStyle.None ? band.Override.RowSelectorNumberStyle : this.displayLayout.Override.RowSelectorNumberStyle;
 		}
 
-		/// <summary>A row's selector left of its cells, in its selector appearance's back colour (a fixed row's in the fixed row selector appearance's), marked where the row is active, with the fixed row button where the band shows it.</summary>
+		/// <summary>A row's selector left of its cells, in its selector appearance's back colour (a fixed row's in the fixed row selector appearance's, else the band's or the layout's row selector appearance's), marked where the row is active, with the fixed row button where the band shows it.</summary>
 		private void DrawRowSelector(Graphics graphics, UltraGridRow row, int x, int y, int height)
 		{
 			int width = this.RowSelectorWidth(row.Band);
@@ -169,7 +169,7 @@ namespace Infragistics.Win.UltraWinGrid
 			bool inError = this.RowDataError(row) != null;
 			Color errorBack = inError ? this.DataErrorAppearanceColor(row.Band, o => o.DataErrorRowSelectorAppearance, true) : Color.Empty;
 			Color fixedBack = this.IsFixed(row) ? this.displayLayout.Override.FixedRowSelectorAppearance.BackColor : Color.Empty;
-			Color back = !errorBack.IsEmpty ? errorBack : !row.RowSelectorAppearance.BackColor.IsEmpty ? row.RowSelectorAppearance.BackColor : !this.HotRowSelectorColor(row).IsEmpty ? this.HotRowSelectorColor(row) : fixedBack;
+			Color back = !errorBack.IsEmpty ? errorBack : !row.RowSelectorAppearance.BackColor.IsEmpty ? row.RowSelectorAppearance.BackColor : !this.HotRowSelectorColor(row).IsEmpty ? this.HotRowSelectorColor(row) : !fixedBack.IsEmpty ? fixedBack : this.OverrideBackColor(row.Band, o => o.RowSelectorAppearance, SystemColors.Control);
 			// A RowSelectorStyle (the band's, else the layout's) gives the selectors its look.
 			this.DrawHeaderFace(graphics, box, back.IsEmpty ? SystemColors.Control : back, !back.IsEmpty, this.RowSelectorStyleOf(row.Band), false);
 			if (inError)

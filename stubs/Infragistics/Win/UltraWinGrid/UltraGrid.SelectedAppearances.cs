@@ -8,7 +8,7 @@ namespace Infragistics.Win.UltraWinGrid
 	public partial class UltraGrid
 	{
 		/// <summary>
-		/// The back (or text) colour of a highlighted cell: a selected cell's from the band's, else the layout's SelectedCellAppearance; then, in a
+		/// The back (or text) colour of a highlighted cell: the active cell's from the band's, else the layout's ActiveCellAppearance; a selected cell's from the band's, else the layout's SelectedCellAppearance; then, in a
 		/// highlighted row, the active row's from the ActiveRowAppearance and a selected row's from the band's, else the layout's SelectedRowAppearance;
 		/// else the system's highlight colour.
 		/// </summary>
@@ -30,8 +30,11 @@ namespace Infragistics.Win.UltraWinGrid
 			UltraGridRow row = cell.Row;
 			UltraGridOverride own = row.Band.Override, layout = this.displayLayout.Override;
 			bool cellSelected = this.selected.Cells.Contains(cell), rowSelected = rowHighlighted && this.selected.Rows.Contains(row);
+			bool cellActive = cell == this.activeCell && layout.ActiveAppearancesEnabled != DefaultableBoolean.False;
 			Appearance[] appearances =
 			{
+				cellActive ? own.ActiveCellAppearance : null,
+				cellActive ? layout.ActiveCellAppearance : null,
 				cellSelected ? own.SelectedCellAppearance : null,
 				cellSelected ? layout.SelectedCellAppearance : null,
 				rowHighlighted && row == this.ActiveRow && layout.ActiveAppearancesEnabled != DefaultableBoolean.False ? layout.ActiveRowAppearance : null,

@@ -1298,8 +1298,9 @@ namespace Infragistics.Win.UltraWinGrid
 		private List<KeyValuePair<UltraGridColumn, Rectangle>> GetCellBounds(UltraGridBand band, int y)
 		{
 			// Columns whose header is fixed on the left (where the layout uses fixed headers) come first, those fixed on the right last.
-			Func<UltraGridColumn, bool> fixedOnLeft = c => this.displayLayout.UseFixedHeaders && c.Header.Fixed && c.Header.FixOnRight != DefaultableBoolean.True;
-			List<UltraGridColumn> columns = band.Columns.Where(c => !c.Hidden && !this.HiddenByCollapsedGroup(c)).OrderBy(c => c.Header.VisiblePosition).OrderBy(GroupOrder).OrderBy(c => c.Header.FixOnRight == DefaultableBoolean.True ? 2 : fixedOnLeft(c) ? 0 : 1).ToList();
+			Func<UltraGridColumn, bool> fixedOnLeft = c => this.IsFixedColumn(c) && c.Header.FixOnRight != DefaultableBoolean.True;
+			Func<UltraGridColumn, bool> fixedOnRight = c => this.IsFixedColumn(c) && c.Header.FixOnRight == DefaultableBoolean.True;
+			List<UltraGridColumn> columns = band.Columns.Where(c => !c.Hidden && !this.HiddenByCollapsedGroup(c)).OrderBy(c => c.Header.VisiblePosition).OrderBy(GroupOrder).OrderBy(c => fixedOnRight(c) ? 2 : fixedOnLeft(c) ? 0 : 1).ToList();
 			int indent = this.RowIndent(band) + this.RowSelectorWidth(band);
 			int buttonWidth = 2 * this.LineHeight;
 			// A button column that shows a picture is two lines wide; one that shows its text is sized as a text column.
@@ -1355,7 +1356,7 @@ namespace Infragistics.Win.UltraWinGrid
 			// When the line is wider than the grid, the columns fixed on the right stay at its right edge and the others scroll under them.
 			int fixedRight = 0;
 			for (int i = 0; i < columns.Count; i++)
-				if (columns[i].Header.FixOnRight == DefaultableBoolean.True)
+				if (fixedOnRight(columns[i]))
 					fixedRight += pictureButton(columns[i]) ? buttonWidth : bounds[i].Value.Width;
 			if (fixedRight > 0 && x > this.RowsAreaWidth)
 			{
@@ -1363,7 +1364,7 @@ namespace Infragistics.Win.UltraWinGrid
 				for (int i = 0; i < bounds.Count; i++)
 				{
 					Rectangle r = bounds[i].Value;
-					if (columns[i].Header.FixOnRight == DefaultableBoolean.True)
+					if (fixedOnRight(columns[i]))
 					{
 						bounds[i] = new KeyValuePair<UltraGridColumn, Rectangle>(columns[i], new Rectangle(edge, y, r.Width, r.Height));
 						edge += r.Width;

@@ -22,7 +22,18 @@ namespace Infragistics.Win.UltraWinGrid
 			if (this.Band != null)
 				this.Band.InvalidateGrid();
 		}
-		public Appearance MergedCellAppearance { get; set; } = new Appearance();
+		/// <summary>A change of the column's merged cell appearance redraws its grid.</summary>
+		public Appearance MergedCellAppearance
+		{
+			get { return this.mergedCellAppearance ?? (this.MergedCellAppearance = new Appearance()); }
+			set
+			{
+				this.mergedCellAppearance = value;
+				if (value != null)
+					value.Changed += (sender, e) => this.InvalidateGrid();
+			}
+		}
+		private Appearance mergedCellAppearance;
 		public DefaultableBoolean AllowRowFiltering { get; set; }
 		private readonly ColumnHeader header = new ColumnHeader();
 

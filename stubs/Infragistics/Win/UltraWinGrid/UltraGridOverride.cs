@@ -46,16 +46,22 @@ namespace Infragistics.Win.UltraWinGrid
 		public FixedRowSortOrder FixedRowSortOrder { get { return this.fixedRowSortOrder; } set { this.fixedRowSortOrder = value; this.Repaint(); } }
 		private FixedRowSortOrder fixedRowSortOrder;
 		public int FixedRowsLimit { get; set; }
-		public Appearance FixedRowAppearance { get; set; } = new Appearance();
-		public Appearance FixedRowCellAppearance { get; set; } = new Appearance();
-		public Appearance FixedRowSelectorAppearance { get; set; } = new Appearance();
+		public Appearance FixedRowAppearance { get { return this.fixedRowAppearance; } set { this.fixedRowAppearance = this.Watched(value); } }
+		private Appearance fixedRowAppearance;
+		public Appearance FixedRowCellAppearance { get { return this.fixedRowCellAppearance; } set { this.fixedRowCellAppearance = this.Watched(value); } }
+		private Appearance fixedRowCellAppearance;
+		public Appearance FixedRowSelectorAppearance { get { return this.fixedRowSelectorAppearance; } set { this.fixedRowSelectorAppearance = this.Watched(value); } }
+		private Appearance fixedRowSelectorAppearance;
 		public MergedCellStyle MergedCellStyle { get { return this.mergedCellStyle; } set { this.mergedCellStyle = value; this.Repaint(); } }
 		private MergedCellStyle mergedCellStyle;
 		public MergedCellContentArea MergedCellContentArea { get { return this.mergedCellContentArea; } set { this.mergedCellContentArea = value; this.Repaint(); } }
 		private MergedCellContentArea mergedCellContentArea;
-		public Appearance MergedCellAppearance { get; set; } = new Appearance();
-		public Appearance FixedHeaderAppearance { get; set; } = new Appearance();
-		public Appearance FixedCellAppearance { get; set; } = new Appearance();
+		public Appearance MergedCellAppearance { get { return this.mergedCellAppearance; } set { this.mergedCellAppearance = this.Watched(value); } }
+		private Appearance mergedCellAppearance;
+		public Appearance FixedHeaderAppearance { get { return this.fixedHeaderAppearance; } set { this.fixedHeaderAppearance = this.Watched(value); } }
+		private Appearance fixedHeaderAppearance;
+		public Appearance FixedCellAppearance { get { return this.fixedCellAppearance; } set { this.fixedCellAppearance = this.Watched(value); } }
+		private Appearance fixedCellAppearance;
 		public System.Drawing.Color FixedCellSeparatorColor { get; set; }
 		/// <summary>Setting it redraws the grid's headers.</summary>
 		public FixedHeaderIndicator FixedHeaderIndicator { get { return this.fixedHeaderIndicator; } set { this.fixedHeaderIndicator = value; this.Repaint(); } }
@@ -111,9 +117,20 @@ namespace Infragistics.Win.UltraWinGrid
 			this.NoVisibleRowsMessageAppearance = new Appearance();
 			this.NoRowsInDataSourceMessageAppearance = new Appearance();
 			this.TemplateAddRowPromptAppearance = new Appearance();
+			this.FixedRowAppearance = new Appearance();
+			this.FixedRowCellAppearance = new Appearance();
+			this.FixedRowSelectorAppearance = new Appearance();
+			this.MergedCellAppearance = new Appearance();
+			this.FixedHeaderAppearance = new Appearance();
+			this.FixedCellAppearance = new Appearance();
+			this.ActiveCellAppearance = new Appearance();
+			this.ActiveRowAppearance = new Appearance();
+			this.RowSelectorAppearance = new Appearance();
+			this.RowPreviewAppearance = new Appearance();
+			this.SpecialRowSeparatorAppearance = new Appearance();
 		}
 
-		/// <summary>The row, cell, header, selected, add-row prompt and empty message appearances draw the grid again as their colours change (as a property grid sets them).</summary>
+		/// <summary>The row, cell, header, active, selected, row selector and preview, fixed, merged, add-row prompt and empty message appearances draw the grid again as their colours change (as a property grid sets them).</summary>
 		private Appearance Watched(Appearance appearance)
 		{
 			if (appearance != null)
@@ -147,8 +164,10 @@ namespace Infragistics.Win.UltraWinGrid
 		public DefaultableBoolean AllowGroupCollapsing { get; set; }
 		public SelectType SelectTypeCell { get; set; }
 
-		public Appearance ActiveCellAppearance { get; set; } = new Appearance();
-		public Appearance ActiveRowAppearance { get; set; } = new Appearance();
+		public Appearance ActiveCellAppearance { get { return this.activeCellAppearance; } set { this.activeCellAppearance = this.Watched(value); } }
+		private Appearance activeCellAppearance;
+		public Appearance ActiveRowAppearance { get { return this.activeRowAppearance; } set { this.activeRowAppearance = this.Watched(value); } }
+		private Appearance activeRowAppearance;
 		public UIElementBorderStyle BorderStyleCell { get; set; }
 		public UIElementBorderStyle BorderStyleRow { get; set; }
 		public Appearance CardAreaAppearance { get; set; } = new Appearance();
@@ -177,8 +196,8 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Made on first use (also again after being set to null, which resets it).</summary>
 		public Appearance RowAlternateAppearance
 		{
-			get { return this.rowAlternateAppearance ?? (this.rowAlternateAppearance = new Appearance()); }
-			set { this.rowAlternateAppearance = value; }
+			get { return this.rowAlternateAppearance ?? (this.rowAlternateAppearance = this.Watched(new Appearance())); }
+			set { this.rowAlternateAppearance = this.Watched(value); this.Repaint(); }
 		}
 		private Appearance rowAlternateAppearance;
 		public int RowSpacingAfter { get { return this.rowSpacingAfter; } set { this.rowSpacingAfter = value; this.Repaint(); } }
@@ -260,14 +279,17 @@ namespace Infragistics.Win.UltraWinGrid
 		public Appearance AddRowAppearance { get; set; } = new Appearance();
 		public Appearance SelectedRowAppearance { get { return this.selectedRowAppearance; } set { this.selectedRowAppearance = this.Watched(value); } }
 		private Appearance selectedRowAppearance;
-		public Appearance RowSelectorAppearance { get; set; } = new Appearance();
-		public Appearance RowPreviewAppearance { get; set; } = new Appearance();
+		public Appearance RowSelectorAppearance { get { return this.rowSelectorAppearance; } set { this.rowSelectorAppearance = this.Watched(value); } }
+		private Appearance rowSelectorAppearance;
+		public Appearance RowPreviewAppearance { get { return this.rowPreviewAppearance; } set { this.rowPreviewAppearance = this.Watched(value); } }
+		private Appearance rowPreviewAppearance;
 		public Appearance SummaryFooterAppearance { get; set; } = new Appearance();
 		public Appearance DataErrorRowAppearance { get; set; } = new Appearance();
 		public Appearance DataErrorRowSelectorAppearance { get; set; } = new Appearance();
 		public Appearance TemplateAddRowPromptAppearance { get { return this.templateAddRowPromptAppearance; } set { this.templateAddRowPromptAppearance = this.Watched(value); } }
 		private Appearance templateAddRowPromptAppearance;
-		public Appearance SpecialRowSeparatorAppearance { get; set; } = new Appearance();
+		public Appearance SpecialRowSeparatorAppearance { get { return this.specialRowSeparatorAppearance; } set { this.specialRowSeparatorAppearance = this.Watched(value); } }
+		private Appearance specialRowSeparatorAppearance;
 		public Appearance NoVisibleRowsMessageAppearance { get { return this.noVisibleRowsMessageAppearance; } set { this.noVisibleRowsMessageAppearance = this.Watched(value); } }
 		private Appearance noVisibleRowsMessageAppearance;
 		public Appearance NoRowsInDataSourceMessageAppearance { get { return this.noRowsInDataSourceMessageAppearance; } set { this.noRowsInDataSourceMessageAppearance = this.Watched(value); } }

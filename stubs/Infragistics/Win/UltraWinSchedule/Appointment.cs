@@ -37,6 +37,9 @@ namespace Infragistics.Win.UltraWinSchedule
 			AppointmentRecurrence recurrence = this.RecurringAppointmentRoot == null ? null : this.RecurringAppointmentRoot.Recurrence;
 			if (changed && recurrence != null && !recurrence.FollowingSeries && !recurrence.Variances.Contains(this))
 				recurrence.Variances.Add(this);
+			// The calendar's views draw the change at once, as IsRemoved does (they draw later, with the value set).
+			if (changed && this.CalendarInfo != null && (recurrence == null || !recurrence.FollowingSeries))
+				this.CalendarInfo.OnViewChanged();
 		}
 
 		/// <summary>Writes the value to the member field (of the calendar's appointments binding) of the bound appointment's row.</summary>

@@ -135,6 +135,9 @@ namespace Infragistics.Win.UltraWinSchedule
 			view.DayOfWeekDisplayStyle = this.DayOfWeekDisplayStyle;
 			view.DayOfWeekCaptionStyle = this.DayOfWeekCaptionStyle;
 			view.DayDisplayStyle = this.DayDisplayStyle;
+			view.BorderStyleDay = this.BorderStyleDay;
+			view.BorderStyleMonthHeader = this.BorderStyleMonthHeader;
+			view.BorderStyleMonthPopup = this.BorderStyleMonthPopup;
 			view.AllowFocus = false;
 			// An empty combo shows the month of the date it held last.
 			DateTime shown = base.Value;

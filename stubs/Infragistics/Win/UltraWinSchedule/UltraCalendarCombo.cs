@@ -149,6 +149,13 @@ namespace Infragistics.Win.UltraWinSchedule
 		protected override void OnPaint(System.Windows.Forms.PaintEventArgs e)
 		{
 			base.OnPaint(e);
+			// A BorderStyle set takes the place of the picker's own sunken border: its edge is cleared to the face and the style drawn there.
+			if (this.BorderStyle != UIElementBorderStyle.Default)
+			{
+				using (System.Drawing.Pen face = new System.Drawing.Pen(System.Drawing.SystemColors.Window, 2))
+					e.Graphics.DrawRectangle(face, 1, 1, this.ClientSize.Width - 2, this.ClientSize.Height - 2);
+				AppearancePainting.DrawBorder(e.Graphics, this.ClientRectangle, this.BorderStyle, System.Drawing.Color.Empty);
+			}
 			bool ownBack = this.BackColor != System.Drawing.SystemColors.Window;
 			System.Drawing.Font font = AppearancePainting.CreateFont(this.Font, this.Appearance.FontData);
 			if (!this.isNull && !ownBack && font == null && this.TextPadding.IsEmpty)
@@ -202,7 +209,11 @@ namespace Infragistics.Win.UltraWinSchedule
 		public DayDisplayStyle DayDisplayStyle { get; set; }
 		public DateSelectionType DateSelectionType { get; set; }
 		public UIElementButtonStyle ButtonStyle { get; set; }
-		public UIElementBorderStyle BorderStyle { get; set; }
+		private UIElementBorderStyle borderStyle;
+
+		/// <summary>The border drawn round the combo (the picker's own by default); a change redraws it. The day, month header and
+		/// month popup borders go to the drop-down's calendar.</summary>
+		public UIElementBorderStyle BorderStyle { get { return this.borderStyle; } set { this.borderStyle = value; this.Invalidate(); } }
 		public UIElementBorderStyle BorderStyleDay { get; set; }
 		public UIElementBorderStyle BorderStyleDropDown { get; set; }
 		public UIElementBorderStyle BorderStyleMonthHeader { get; set; }

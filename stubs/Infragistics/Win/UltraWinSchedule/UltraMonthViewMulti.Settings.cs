@@ -244,6 +244,19 @@ namespace Infragistics.Win.UltraWinSchedule
 			if (this.monthPopup != null)
 				this.monthPopup.Dispose();
 			this.monthPopup = new ContextMenuStrip();
+			// A BorderStyleMonthPopup set takes the place of the menu's own border: the plain menu's edge is cleared and the style drawn there.
+			if (this.BorderStyleMonthPopup != UIElementBorderStyle.Default)
+			{
+				this.monthPopup.Renderer = new ToolStripSystemRenderer();
+				// (That renderer leaves the shown month's tick to be drawn.)
+				this.monthPopup.Renderer.RenderItemCheck += (sender, e) => ControlPaint.DrawMenuGlyph(e.Graphics, e.ImageRectangle, MenuGlyph.Checkmark);
+				this.monthPopup.Renderer.RenderToolStripBorder += (sender, e) =>
+				{
+					using (Pen back = new Pen(e.ToolStrip.BackColor, 2))
+						e.Graphics.DrawRectangle(back, 1, 1, e.ToolStrip.Width - 2, e.ToolStrip.Height - 2);
+					AppearancePainting.DrawBorder(e.Graphics, new Rectangle(Point.Empty, e.ToolStrip.Size), this.BorderStyleMonthPopup, Color.Empty);
+				};
+			}
 			int offset = (month.Year - this.FirstMonth.Year) * 12 + month.Month - this.FirstMonth.Month;
 			for (int i = -3; i <= 3; i++)
 			{

@@ -247,12 +247,16 @@ namespace Infragistics.Win.UltraWinSchedule
 				this.ScrollMonths(first, 1 - shown);
 		}
 
-		public UIElementBorderStyle BorderStyle { get; set; }
+		private UIElementBorderStyle borderStyle, borderStyleDay, borderStyleMonthHeader;
+
+		/// <summary>The borders drawn round the control, each day and each month header (none by default); a change redraws the control.</summary>
+		public UIElementBorderStyle BorderStyle { get { return this.borderStyle; } set { this.borderStyle = value; this.Invalidate(); } }
 		public Appearance ScrollButtonAppearance { get; set; }
 		public Appearance Appearance { get; set; } = new Appearance();
 
-		public UIElementBorderStyle BorderStyleDay { get; set; }
-		public UIElementBorderStyle BorderStyleMonthHeader { get; set; }
+		public UIElementBorderStyle BorderStyleDay { get { return this.borderStyleDay; } set { this.borderStyleDay = value; this.Invalidate(); } }
+		public UIElementBorderStyle BorderStyleMonthHeader { get { return this.borderStyleMonthHeader; } set { this.borderStyleMonthHeader = value; this.Invalidate(); } }
+		/// <summary>The border drawn round the month popup (its menu's own by default).</summary>
 		public UIElementBorderStyle BorderStyleMonthPopup { get; set; }
 		public UIElementButtonStyle ButtonStyle { get; set; }
 		public TipStyleDay TipStyle { get; set; } = TipStyleDay.Default;
@@ -357,7 +361,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.Relayout();
 		}
 
-		/// <summary>Draws the month captions, day-of-week names and day numbers (trailing and disabled days, and those outside MinDate..MaxDate, greyed).</summary>
+		/// <summary>Draws the month captions, day-of-week names and day numbers (trailing and disabled days, and those outside MinDate..MaxDate, greyed), and the borders round the days, month headers and control.</summary>
 		protected override void OnPaint(System.Windows.Forms.PaintEventArgs e)
 		{
 			base.OnPaint(e);
@@ -366,6 +370,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			using (System.Drawing.Font font = AppearancePainting.CreateFont(this.Font, this.Appearance.FontData))
 				this.Paint(e.Graphics, this.UIElement, font ?? this.Font);
 			this.PaintScrollButtons(e.Graphics);
+			AppearancePainting.DrawBorder(e.Graphics, this.ClientRectangle, this.BorderStyle, System.Drawing.Color.Empty);
 		}
 
 		/// <summary>Whether the calendar's selected date ranges (its alternate ones where the control uses those) hold the day.</summary>
@@ -438,6 +443,10 @@ namespace Infragistics.Win.UltraWinSchedule
 					using (textFont)
 						System.Windows.Forms.TextRenderer.DrawText(g, text.Text, textFont ?? font, text.Rect, grey ? System.Drawing.SystemColors.GrayText : day != null && !day.IsTrailingDay && this.IsSelected(day.Day) ? System.Drawing.SystemColors.HighlightText : !look.ForeColor.IsEmpty ? look.ForeColor : !fore.IsEmpty ? fore : this.ForeColor,
 							System.Windows.Forms.TextFormatFlags.HorizontalCenter | System.Windows.Forms.TextFormatFlags.VerticalCenter | System.Windows.Forms.TextFormatFlags.SingleLine);
+					if (day != null)
+						AppearancePainting.DrawBorder(g, day.Rect, this.BorderStyleDay, System.Drawing.Color.Empty);
+					else if (element is MonthViewMulti.MonthUIElement)
+						AppearancePainting.DrawBorder(g, text.Rect, this.BorderStyleMonthHeader, System.Drawing.Color.Empty);
 				}
 				this.Paint(g, child, font);
 			}

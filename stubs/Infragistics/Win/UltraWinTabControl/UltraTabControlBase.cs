@@ -630,9 +630,11 @@ namespace Infragistics.Win.UltraWinTabControl
 			int thumbWidth = this.ScrollTrackExtent > 0 ? this.ScrollTrackExtent : 60;
 			if (this.TabsAtSide)
 				return this.LayOutSideTabs(visible, widths, spacing, buttons, thumbWidth);
+			// A single row keeps the new tab button at its end, the tabs scrolling before it.
+			int newWidth = !this.IsMultiRow && this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Default && this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Hidden ? HeaderHeight + 2 : 0;
 			if (!this.IsMultiRow && this.ScrollButtons != Infragistics.Win.UltraWinTabs.TabScrollButtons.None)
 			{
-				if (this.ScrollButtons == Infragistics.Win.UltraWinTabs.TabScrollButtons.Always || total > this.ClientSize.Width - buttons.Count * HeaderButtonWidth)
+				if (this.ScrollButtons == Infragistics.Win.UltraWinTabs.TabScrollButtons.Always || total + newWidth > this.ClientSize.Width - buttons.Count * HeaderButtonWidth)
 					buttons.InsertRange(0, this.GetScrollParts());
 			}
 			int buttonsWidth, area;
@@ -642,7 +644,7 @@ namespace Infragistics.Win.UltraWinTabControl
 				buttonsWidth = 0;
 				foreach (HeaderPart part in buttons)
 					buttonsWidth += part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth;
-				area = Math.Max(0, this.ClientSize.Width - buttonsWidth - (buttonsWidth > 0 ? 2 : 0));
+				area = Math.Max(0, this.ClientSize.Width - buttonsWidth - (buttonsWidth > 0 ? 2 : 0) - newWidth);
 				int x = 0, y = 0;
 				bool perRow = this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowTabsPerRow && this.TabsPerRow > 0;
 				if (this.IsMultiRow)
@@ -662,8 +664,8 @@ namespace Infragistics.Win.UltraWinTabControl
 					items.Add(new HeaderItem { Part = HeaderPart.Tab, Tab = visible[i], Bounds = new Rectangle(x, y, this.IsMultiRow ? width : Math.Min(width, area - x), HeaderHeight) });
 					x += width + spacing;
 				}
-				if (this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Default && this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Hidden && x + HeaderHeight + 2 <= Math.Max(area, this.IsMultiRow ? this.ClientSize.Width : 0))
-					items.Add(new HeaderItem { Part = HeaderPart.New, Bounds = new Rectangle(x + 2, y, HeaderHeight, HeaderHeight) });
+				if (newWidth > 0 || this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Default && this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Hidden && x + HeaderHeight + 2 <= Math.Max(area, this.IsMultiRow ? this.ClientSize.Width : 0))
+					items.Add(new HeaderItem { Part = HeaderPart.New, Bounds = new Rectangle((newWidth > 0 ? Math.Min(x, area) : x) + 2, y, HeaderHeight, HeaderHeight) });
 				if (this.IsMultiRow && this.MaxVisibleTabRows > 0 && this.ScrollButtons != Infragistics.Win.UltraWinTabs.TabScrollButtons.None && !buttons.Contains(HeaderPart.Previous)
 					&& items.Select(item => item.Bounds.Y).Distinct().Count() > this.MaxVisibleTabRows)
 				{
@@ -675,7 +677,7 @@ namespace Infragistics.Win.UltraWinTabControl
 			}
 			// The right orientations put each row's tabs at its far end, next to the buttons.
 			if (this.TabOrientation == Infragistics.Win.UltraWinTabs.TabOrientation.TopRight || this.TabOrientation == Infragistics.Win.UltraWinTabs.TabOrientation.BottomRight)
-				MoveRight(items, item => Math.Max(0, area - items.Where(other => other.Bounds.Y == item.Bounds.Y).Max(other => other.Bounds.Right)));
+				MoveRight(items, item => Math.Max(0, area + newWidth - items.Where(other => other.Bounds.Y == item.Bounds.Y).Max(other => other.Bounds.Right)));
 			if (this.IsMultiRow && this.MultiRowSelectionStyle != Infragistics.Win.UltraWinTabs.MultiRowSelectionStyle.MaintainRowOrder)
 				this.MoveSelectedRowNextToPage(items);
 			if (this.IsMultiRow && this.MaxVisibleTabRows > 0)
@@ -1161,6 +1163,8 @@ namespace Infragistics.Win.UltraWinTabControl
 			this.SelectedTab = tab;
 			if (this.AfterNewTabButtonClicked != null)
 				this.AfterNewTabButtonClicked(this, new TabEventArgs(tab));
+			// The handler may name the tab, widening it: it is scrolled into view as named.
+			this.EnsureTabVisible(tab);
 			this.Invalidate();
 		}
 
