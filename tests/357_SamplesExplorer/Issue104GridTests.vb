@@ -9,7 +9,7 @@ Imports Xunit
 ' Issue 104 (items 1, 4): the layout's back colour behind the rows; cells a drag selects show the SelectedCellAppearance.
 Public Class Issue104GridTests
 
-    Private Shared Function Pixel(ByVal grid As Control, ByVal x As Integer, ByVal y As Integer) As Integer
+    Friend Shared Function Pixel(ByVal grid As Control, ByVal x As Integer, ByVal y As Integer) As Integer
         Using drawn As New Bitmap(grid.Width, grid.Height)
             grid.DrawToBitmap(drawn, New Rectangle(Point.Empty, grid.Size))
             Return drawn.GetPixel(x, y).ToArgb()

@@ -7,13 +7,6 @@ Imports Xunit
 ' Issue 130 (item 1): the grid-wide (Override) looks that frmAppearances' tree edits are drawn, at once.
 Public Class Issue130OverrideAppearancesTests
 
-    Private Shared Function Pixel(ByVal grid As Control, ByVal x As Integer, ByVal y As Integer) As Integer
-        Using drawn As New Bitmap(grid.Width, grid.Height)
-            grid.DrawToBitmap(drawn, New Rectangle(Point.Empty, grid.Size))
-            Return drawn.GetPixel(x, y).ToArgb()
-        End Using
-    End Function
-
     ' frmAppearances: a colour given in the picker that a double-click on ActiveCellAppearance, RowSelectorAppearance, RowAlternateAppearance
     ' or ActiveRowAppearance opens redraws the grid, the active cell (out of edit mode), the row selectors, every second row and the active row in it.
     <Fact>
@@ -38,14 +31,14 @@ Public Class Issue130OverrideAppearancesTests
                            redrawn = False
                            DirectCast(FormsATests.OpenPicker().propertyGrid.SelectedObject, Infragistics.Win.Appearance).BackColor = color
                            Assert.True(redrawn, nodeName)
-                           Assert.Equal(color.ToArgb(), Pixel(grid, at.Right - 10, at.Y + at.Height \ 2))
+                           Assert.Equal(color.ToArgb(), Issue104GridTests.Pixel(grid, at.Right - 10, at.Y + at.Height \ 2))
                        End Sub
             pick("m_ActiveCellAppearanceNode", Color.Yellow, cell)
             Dim selector As Rectangle = grid.DisplayLayout.UIElement.GetDescendant(GetType(RowSelectorUIElement), grid.Rows(2)).Rect
             pick("m_RowSelectorAppearanceNode", Color.Red, selector)
             pick("m_AltRowAppearanceNode", Color.LightYellow, grid.Rows(3).Cells("LastName").GetUIElement(Nothing, Nothing).Rect)
             pick("m_ActiveRowAppearanceNode", Color.Plum, grid.Rows(1).Cells("LastName").GetUIElement(Nothing, Nothing).Rect)
-            Assert.Equal(Color.Yellow.ToArgb(), Pixel(grid, cell.Right - 10, cell.Y + cell.Height \ 2))
+            Assert.Equal(Color.Yellow.ToArgb(), Issue104GridTests.Pixel(grid, cell.Right - 10, cell.Y + cell.Height \ 2))
         Finally
             FormsATests.ClosePickers()
             explorer.Dispose()
