@@ -18,7 +18,7 @@ Public Class FeatureControlPanelTests
         main.Close()
     End Sub
 
-    Private Shared Function Find(Of T As Control)(form As Form, name As String) As T
+    Friend Shared Function Find(Of T As Control)(form As Form, name As String) As T
         Return DirectCast(form.Controls.Find(name, True).Single(), T)
     End Function
 

@@ -5,17 +5,13 @@ Imports Xunit
 
 Public Class Issue130TreeScrollTests
 
-    Private Shared Function Find(Of T As Control)(form As Form, name As String) As T
-        Return DirectCast(form.Controls.Find(name, True).Single(), T)
-    End Function
-
     <Fact>
     Public Sub ExpandedTree_ItsScrollBarEdgeIsUncovered_AndTheWheelScrollsIt()
         Dim main As New frmMain()
         Try
             main.Show()
             Application.DoEvents()
-            Dim tree = Find(Of UltraTree)(main, "ultraTree1")
+            Dim tree = FeatureControlPanelTests.Find(Of UltraTree)(main, "ultraTree1")
 
             ' The tree's right edge, where its vertical scroll bar lies, is the tree's own, not under the panel.
             Dim barPoint As New Point(tree.Right - 2, tree.Top + tree.Height \ 2)

@@ -3,17 +3,7 @@ Imports Infragistics.Win.UltraWinSchedule.MonthViewMulti
 Imports MonthViewMultiPropsVB
 Imports Xunit
 
-Public Class Issue131BorderStylesTests
-
-    Private Shared Function Snapshot(view As Control) As Bitmap
-        Dim bitmap As New Bitmap(view.Width, view.Height)
-        view.DrawToBitmap(bitmap, New Rectangle(Point.Empty, view.Size))
-        Return bitmap
-    End Function
-
-    Private Shared Sub Choose(combo As ComboBox, value As UIElementBorderStyle)
-        combo.SelectedIndex = combo.Items.IndexOf(value)
-    End Sub
+Partial Public Class FormTests
 
     ' Issue 131, item 3: the Border Styles tab's Border Style (Solid) draws a line round the month view and the calendar combo,
     ' Border Style Day (Raised) a raised edge round each day and Month Header Border Style (Inset) a sunken one round each month header.

@@ -317,9 +317,10 @@ namespace Infragistics.Win.UltraWinGanttView
 			this.scroll.Maximum = Math.Max(0, span);
 			this.scroll.LargeChange = Math.Max(1, days - 1);
 			int fit = Math.Max(1, (this.ClientSize.Height - SystemInformation.HorizontalScrollBarHeight - header) / rowHeight);
-			if (this.rowScroll.Visible != rows.Count + 1 > fit)
+			bool rowsOverflow = rows.Count + 1 > fit;
+			if (this.rowScroll.Visible != rowsOverflow)
 			{
-				this.rowScroll.Visible = rows.Count + 1 > fit;
+				this.rowScroll.Visible = rowsOverflow;
 				this.PerformLayout();
 			}
 			this.rowScroll.Maximum = rows.Count;

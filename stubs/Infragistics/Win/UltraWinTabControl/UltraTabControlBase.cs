@@ -631,7 +631,8 @@ namespace Infragistics.Win.UltraWinTabControl
 			if (this.TabsAtSide)
 				return this.LayOutSideTabs(visible, widths, spacing, buttons, thumbWidth);
 			// A single row keeps the new tab button at its end, the tabs scrolling before it.
-			int newWidth = !this.IsMultiRow && this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Default && this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Hidden ? HeaderHeight + 2 : 0;
+			bool newShown = this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Default && this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Hidden;
+			int newWidth = !this.IsMultiRow && newShown ? HeaderHeight + 2 : 0;
 			if (!this.IsMultiRow && this.ScrollButtons != Infragistics.Win.UltraWinTabs.TabScrollButtons.None)
 			{
 				if (this.ScrollButtons == Infragistics.Win.UltraWinTabs.TabScrollButtons.Always || total + newWidth > this.ClientSize.Width - buttons.Count * HeaderButtonWidth)
@@ -664,7 +665,7 @@ namespace Infragistics.Win.UltraWinTabControl
 					items.Add(new HeaderItem { Part = HeaderPart.Tab, Tab = visible[i], Bounds = new Rectangle(x, y, this.IsMultiRow ? width : Math.Min(width, area - x), HeaderHeight) });
 					x += width + spacing;
 				}
-				if (newWidth > 0 || this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Default && this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Hidden && x + HeaderHeight + 2 <= Math.Max(area, this.IsMultiRow ? this.ClientSize.Width : 0))
+				if (newShown && (newWidth > 0 || x + HeaderHeight + 2 <= Math.Max(area, this.IsMultiRow ? this.ClientSize.Width : 0)))
 					items.Add(new HeaderItem { Part = HeaderPart.New, Bounds = new Rectangle((newWidth > 0 ? Math.Min(x, area) : x) + 2, y, HeaderHeight, HeaderHeight) });
 				if (this.IsMultiRow && this.MaxVisibleTabRows > 0 && this.ScrollButtons != Infragistics.Win.UltraWinTabs.TabScrollButtons.None && !buttons.Contains(HeaderPart.Previous)
 					&& items.Select(item => item.Bounds.Y).Distinct().Count() > this.MaxVisibleTabRows)
