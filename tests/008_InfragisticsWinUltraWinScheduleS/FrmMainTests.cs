@@ -120,7 +120,7 @@ namespace InfragisticsWinUltraWinScheduleS008.Tests
             Assert.True(e.ClearSelectedAppointments);
         }
 
-        private static void Mouse(Control control, string method, int x, int y)
+        internal static void Mouse(Control control, string method, int x, int y)
         {
             typeof(Control).GetMethod(method, BindingFlags.Instance | BindingFlags.NonPublic).Invoke(control, new object[] { new MouseEventArgs(MouseButtons.Left, 1, x, y, 0) });
         }

@@ -33,12 +33,12 @@ namespace DataBinding.Tests
             return (T)typeof(global::DataBinding.DataBinding).GetField(name, BindingFlags.Instance | BindingFlags.NonPublic).GetValue(this.form);
         }
 
-        private UltraCalendarInfo Calendar
+        internal UltraCalendarInfo Calendar
         {
             get { return this.Field<UltraCalendarInfo>("ultraCalendarInfo1"); }
         }
 
-        private UltraGrid Appointments
+        internal UltraGrid Appointments
         {
             get { return this.Field<UltraGrid>("AppointmentGrid"); }
         }

@@ -78,6 +78,8 @@ namespace Infragistics.Win.UltraWinGrid
 			// The list's first paint finds whether its horizontal bar takes room from the rows: the row is scrolled into view after it.
 			list.Update();
 			list.ActiveRow = active;
+			if (active != null)
+				list.ScrollRowIntoView(active);
 		}
 
 		/// <summary>Whether the message is a mouse press on the owner's form elsewhere than on the owner or the list (one that closes the open list).</summary>

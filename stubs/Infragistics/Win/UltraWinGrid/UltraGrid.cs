@@ -392,8 +392,8 @@ namespace Infragistics.Win.UltraWinGrid
 				value.ExpandAncestors();
 				this.ScrollRowIntoView(value);
 				// A row not yet in the binding context's list (one just added, not committed) leaves its position as it is.
-				if (this.currencyManager != null && value.ParentCollection == this.rows && value.ListObject != null && this.currencyManager.Position != value.Index && value.Index < this.currencyManager.Count)
-					this.currencyManager.Position = value.Index;
+				if (this.currencyManager != null && value.ParentCollection == this.rows && value.ListObject != null && this.currencyManager.Position != value.ListIndex && value.ListIndex < this.currencyManager.Count)
+					this.currencyManager.Position = value.ListIndex;
 				if (this.EventManager.IsEnabled(GridEventIds.AfterRowActivate) && this.AfterRowActivate != null)
 					this.AfterRowActivate(this, EventArgs.Empty);
 			}
@@ -412,7 +412,7 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			int position = this.currencyManager.Position;
 			if (position >= 0 && position < this.rows.Count && !this.rows.IsGroupByRows)
-				this.ActiveRow = this.rows[position];
+				this.ActiveRow = this.rows.FindRow(this.rows.List[position]);
 		}
 
 		/// <summary>Follows the binding context's position of the data source (when the grid has a binding context): the row at its position is active once bound.</summary>

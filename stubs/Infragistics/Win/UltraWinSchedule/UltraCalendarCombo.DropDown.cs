@@ -150,7 +150,11 @@ namespace Infragistics.Win.UltraWinSchedule
 			view.PickDays = this.PickDays;
 			view.Size = view.GetControlSize(view.MonthDimensions.Width, view.MonthDimensions.Height);
 
-			Panel panel = new Panel { BackColor = SystemColors.Window, Size = view.Size, Font = this.Font };
+			// A BorderStyleDropDown set is drawn round the drop-down, the calendar and date buttons moved in from its edge.
+			int edge = this.BorderStyleDropDown == UIElementBorderStyle.Default ? 0 : 2;
+			view.Location = new Point(edge, edge);
+			Panel panel = new Panel { BackColor = SystemColors.Window, Size = view.Size + new Size(2 * edge, 2 * edge), Font = this.Font };
+			panel.Paint += (sender, e) => AppearancePainting.DrawBorder(e.Graphics, panel.ClientRectangle, this.BorderStyleDropDown, Color.Empty);
 			panel.Controls.Add(view);
 			if (this.DateButtonAreaVisible && this.DateButtons.Count > 0)
 			{
@@ -159,7 +163,7 @@ namespace Infragistics.Win.UltraWinSchedule
 				for (int i = 0; i < this.DateButtons.Count; i++)
 				{
 					DateButton dateButton = this.DateButtons[i];
-					Button button = new Button { Text = string.IsNullOrEmpty(dateButton.Caption) && dateButton.Type == DateButtonType.Today ? "Today" : dateButton.Caption, Bounds = new Rectangle(i * width, view.Height, width, height), BackColor = SystemColors.Control };
+					Button button = new Button { Text = string.IsNullOrEmpty(dateButton.Caption) && dateButton.Type == DateButtonType.Today ? "Today" : dateButton.Caption, Bounds = new Rectangle(edge + i * width, edge + view.Height, width, height), BackColor = SystemColors.Control };
 					button.Click += delegate { this.ClickDateButton(dateButton); };
 					panel.Controls.Add(button);
 				}

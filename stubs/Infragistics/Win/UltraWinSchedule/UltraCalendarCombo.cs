@@ -212,7 +212,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		private UIElementBorderStyle borderStyle;
 
 		/// <summary>The border drawn round the combo (the picker's own by default); a change redraws it. The day, month header and
-		/// month popup borders go to the drop-down's calendar.</summary>
+		/// month popup borders go to the drop-down's calendar, the drop-down border round the drop-down.</summary>
 		public UIElementBorderStyle BorderStyle { get { return this.borderStyle; } set { this.borderStyle = value; this.Invalidate(); } }
 		public UIElementBorderStyle BorderStyleDay { get; set; }
 		public UIElementBorderStyle BorderStyleDropDown { get; set; }

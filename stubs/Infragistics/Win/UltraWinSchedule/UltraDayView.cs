@@ -773,6 +773,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		protected override void OnMouseDown(System.Windows.Forms.MouseEventArgs e)
 		{
 			base.OnMouseDown(e);
+			bool atEndEdge;
+			this.pressedAppointment = this.AppointmentFromPoint(e.Location, out atEndEdge);
 			if (this.InAppointmentGesture || this.BeginColumnResize(e))
 				return;
 			if (this.AllDayScrollButtons && (this.AllDayScrollButton(true).Contains(e.Location) || this.AllDayScrollButton(false).Contains(e.Location)))
@@ -807,6 +809,7 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		private bool dragging;
 		private int panFromY = -1, panFromSlot;
+		private Appointment pressedAppointment;
 
 		protected override void OnMouseMove(System.Windows.Forms.MouseEventArgs e)
 		{
@@ -828,8 +831,9 @@ namespace Infragistics.Win.UltraWinSchedule
 		{
 			base.OnMouseDoubleClick(e);
 			this.dragging = false;
+			// The double click is on the appointment its second press was on (the drag or resize that press began may have left the pointer off it), else on the one under the pointer.
 			bool atEndEdge;
-			Appointment shown = this.AppointmentFromPoint(e.Location, out atEndEdge);
+			Appointment shown = this.pressedAppointment ?? this.AppointmentFromPoint(e.Location, out atEndEdge);
 			if (shown != null)
 			{
 				// A double click on an appointment opens its dialog.
@@ -854,6 +858,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.resizeFromX = -1;
 			this.dragging = false;
 			this.panFromY = -1;
+			this.pressedAppointment = null;
 		}
 
 		/// <summary>Whether the time is in the owner's working hours: per the owner's settings for its date, else for a recurrence

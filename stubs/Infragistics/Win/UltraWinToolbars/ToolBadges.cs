@@ -16,8 +16,15 @@ namespace Infragistics.Win.UltraWinToolbars
 		{
 			AttachItems(strip, manager, area);
 			string shown = null;
-			EventHandler idle = (sender, e) =>
+			EventHandler idle = null;
+			idle = (sender, e) =>
 			{
+				// Mono's ToolStrip.Dispose raises no Disposed event: a strip thrown away lets go of the handler here.
+				if (strip.IsDisposed)
+				{
+					Application.Idle -= idle;
+					return;
+				}
 				string now = Describe(manager.NotificationBadgeSettings) + Describe(area);
 				foreach (ToolStripItem item in strip.Items)
 				{
@@ -30,7 +37,6 @@ namespace Infragistics.Win.UltraWinToolbars
 				shown = now;
 			};
 			Application.Idle += idle;
-			strip.Disposed += (sender, e) => Application.Idle -= idle;
 		}
 
 		private static string Describe(NotificationBadgeSettings settings)

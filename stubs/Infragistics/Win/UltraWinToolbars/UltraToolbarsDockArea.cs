@@ -119,6 +119,8 @@ namespace Infragistics.Win.UltraWinToolbars
 						item.Padding = new Padding(item.Padding.Left + 6, item.Padding.Top + 6, item.Padding.Right + 6, item.Padding.Bottom + 6);
 				if (strip.Items.Count > 0)
 					rows.Add(strip);
+				else
+					strip.Dispose();
 			}
 			if (this.dockedPosition == DockedPosition.Top && this.ToolbarsManager.NavigationToolbar.Visible)
 				rows.Add(this.CreateNavigationToolbar());
