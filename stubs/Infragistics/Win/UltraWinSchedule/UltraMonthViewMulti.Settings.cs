@@ -3,6 +3,7 @@
 using System;
 using System.Drawing;
 using System.Globalization;
+using System.Reflection;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinSchedule
@@ -212,7 +213,8 @@ namespace Infragistics.Win.UltraWinSchedule
 						DateTime first = new DateTime(month.VisibleMonth.Month.Year.YearNumber, month.VisibleMonth.Month.MonthNumber, 1);
 						if (this.AllowMonthSelection && this.SelectsRanges)
 							this.SelectDays(first, first.AddMonths(1).AddDays(-1));
-						if (this.AllowMonthPopup)
+						// A pick that has closed a calendar combo's drop-down leaves no month for the list to move.
+						if (this.AllowMonthPopup && this.Visible)
 							this.ShowMonthPopup(first, part.Rect);
 						return true;
 					}
@@ -257,6 +259,15 @@ namespace Infragistics.Win.UltraWinSchedule
 					AppearancePainting.DrawBorder(e.Graphics, new Rectangle(Point.Empty, e.ToolStrip.Size), this.BorderStyleMonthPopup, Color.Empty);
 				};
 			}
+			// Mono lets the keyboard capture go when the list closes: the calendar combo's drop-down the view sits in takes it back,
+			// so that Escape or a click outside it still closes it.
+			ToolStripDropDown dropDown = this.TopLevelControl as ToolStripDropDown;
+			if (dropDown != null)
+				this.monthPopup.Closed += delegate
+				{
+					if (dropDown.Visible)
+						typeof(ToolStrip).GetProperty("KeyboardActive", BindingFlags.Instance | BindingFlags.NonPublic).SetValue(dropDown, true, null);
+				};
 			int offset = (month.Year - this.FirstMonth.Year) * 12 + month.Month - this.FirstMonth.Month;
 			for (int i = -3; i <= 3; i++)
 			{
