@@ -28,6 +28,11 @@ Public Class FormTests
         combo.SelectedIndex = combo.Items.IndexOf(value)
     End Sub
 
+    ''' <summary>The month view of the combo's open drop-down (Nothing while it is closed).</summary>
+    Friend Shared Function DropDownView(combo As UltraCalendarCombo) As UltraMonthViewMulti
+        Return CType(GetType(UltraCalendarCombo).GetField("dropDownView", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(combo), UltraMonthViewMulti)
+    End Function
+
     ''' <summary>Right-clicks the first element of the type in the month view.</summary>
     Private Shared Function RightClick(form As frmCommonProps, elementType As Type, Optional index As Integer = 0, Optional atLeftEdge As Boolean = False) As UIElement
         Dim found As New List(Of UIElement)

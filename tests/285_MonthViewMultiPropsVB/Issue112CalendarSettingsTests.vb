@@ -52,14 +52,14 @@ Public Class Issue112CalendarSettingsTests
             Dim combo = form.UltraCalendarCombo1
             combo.Value = New DateTime(2024, 5, 10)
             Press(combo, combo.ClientSize.Width - 5, combo.ClientSize.Height \ 2)
-            Dim view = CType(GetType(UltraCalendarCombo).GetField("dropDownView", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(combo), UltraMonthViewMulti)
+            Dim view = FormTests.DropDownView(combo)
             Dim days = Elements(Of DayUIElement)(view.UIElement)
             Assert.Equal(System.DayOfWeek.Monday, days.OrderBy(Function(d) d.Rect.X).First().Date.DayOfWeek)
 
             Dim day = days.First(Function(d) d.Date = New DateTime(2024, 5, 22) AndAlso Not d.IsTrailingDay)
             Press(view, day.Rect.X + day.Rect.Width \ 2, day.Rect.Y + day.Rect.Height \ 2)
             Assert.Equal(New DateTime(2024, 5, 22), combo.Value)
-            Assert.Same(view, GetType(UltraCalendarCombo).GetField("dropDownView", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(combo))
+            Assert.Same(view, FormTests.DropDownView(combo))
         Finally
             form.Close()
         End Try

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinSchedule
 Imports Xunit
@@ -12,7 +11,7 @@ Partial Public Class FormTests
                 Choose(form.cboBorderStyleDropDown, UIElementBorderStyle.Solid)
                 Dim combo = form.UltraCalendarCombo1
                 Raise(combo, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, combo.ClientSize.Width - 5, combo.ClientSize.Height \ 2, 0))
-                Dim view = CType(GetType(UltraCalendarCombo).GetField("dropDownView", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(combo), Control)
+                Dim view = DropDownView(combo)
                 Using dropDown = Snapshot(view.Parent)
                     Assert.Equal(SystemColors.ControlDark.ToArgb(), dropDown.GetPixel(0, dropDown.Height \ 2).ToArgb())
                     Assert.Equal(SystemColors.ControlDark.ToArgb(), dropDown.GetPixel(dropDown.Width \ 2, dropDown.Height - 1).ToArgb())

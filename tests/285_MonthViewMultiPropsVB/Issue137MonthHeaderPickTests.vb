@@ -8,7 +8,7 @@ Partial Public Class FormTests
     ''' <summary>Opens the Calendar Combo's drop-down and presses its month header; returns the drop-down's month view.</summary>
     Private Shared Function PressDropDownMonthHeader(combo As UltraCalendarCombo) As UltraMonthViewMulti
         Raise(combo, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, combo.ClientSize.Width - 5, combo.ClientSize.Height \ 2, 0))
-        Dim view = CType(GetType(UltraCalendarCombo).GetField("dropDownView", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(combo), UltraMonthViewMulti)
+        Dim view = DropDownView(combo)
         Dim header = MonthHeader(view).Rect
         Raise(view, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, header.X + header.Width \ 2, header.Y + header.Height \ 2, 0))
         Return view
