@@ -26,12 +26,12 @@ namespace UltraDockingDemo.Tests
             this.form.Dispose();
         }
 
-        private T Field<T>(string name)
+        internal T Field<T>(string name)
         {
             return (T)typeof(MainDialog).GetField(name, BindingFlags.Instance | BindingFlags.NonPublic).GetValue(this.form);
         }
 
-        private UltraDockManager Manager
+        internal UltraDockManager Manager
         {
             get { return this.Field<UltraDockManager>("ultraDockManager1"); }
         }
@@ -41,7 +41,7 @@ namespace UltraDockingDemo.Tests
             get { return this.Field<ListBox>("listBoxEvents"); }
         }
 
-        private DockableControlPane Pane(string text)
+        internal DockableControlPane Pane(string text)
         {
             return this.Manager.ControlPanes.Single(p => p.Text == text);
         }
@@ -51,7 +51,7 @@ namespace UltraDockingDemo.Tests
             get { return (string)this.Events.Items[this.Events.Items.Count - 1]; }
         }
 
-        private static void Raise(Control control, string method, EventArgs e)
+        internal static void Raise(Control control, string method, EventArgs e)
         {
             typeof(Control).GetMethod(method, BindingFlags.Instance | BindingFlags.NonPublic, null, new[] { e.GetType() }, null).Invoke(control, new object[] { e });
         }

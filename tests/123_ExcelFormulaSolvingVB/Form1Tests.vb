@@ -8,7 +8,7 @@ Imports Xunit
 
 Public Class Form1Tests
 
-    Private Shared Sub Run(test As Action(Of Form1))
+    Friend Shared Sub Run(test As Action(Of Form1))
         Dim form As New Form1()
         Try
             form.Show()
@@ -19,11 +19,11 @@ Public Class Form1Tests
         End Try
     End Sub
 
-    Private Shared Function Find(Of T As Control)(form As Form1, name As String) As T
+    Friend Shared Function Find(Of T As Control)(form As Form1, name As String) As T
         Return DirectCast(form.Controls.Find(name, True).Single(), T)
     End Function
 
-    Private Shared Function Apply(form As Form1, formula As String) As String
+    Friend Shared Function Apply(form As Form1, formula As String) As String
         Find(Of UltraComboEditor)(form, "cmbFormula").Text = formula
         Find(Of UltraButton)(form, "btnApplyFormula").PerformClick()
         Return Find(Of UltraTextEditor)(form, "txtResult").Text

@@ -8,7 +8,7 @@ Imports Xunit
 
 Public Class SamplesFormTests
 
-    Private Shared Sub Run(ByVal check As Action(Of SamplesForm, UltraLiveTileView))
+    Friend Shared Sub Run(ByVal check As Action(Of SamplesForm, UltraLiveTileView))
         Dim form As New SamplesForm()
         Try
             form.Show()
@@ -19,7 +19,7 @@ Public Class SamplesFormTests
         End Try
     End Sub
 
-    Private Shared Function Find(Of T As Control)(ByVal root As Control, ByVal name As String) As T
+    Friend Shared Function Find(Of T As Control)(ByVal root As Control, ByVal name As String) As T
         Return DirectCast(root.Controls.Find(name, True).Single(), T)
     End Function
 

@@ -22,11 +22,15 @@ Public Class FeatureControlPanelTests
         Return DirectCast(form.Controls.Find(name, True).Single(), T)
     End Function
 
+    Private Sub UsePanel(feature As NewFeatureType, action As Action(Of frmControlPanel))
+        UsePanel(main, feature, action)
+    End Sub
+
     ''' <summary>
     ''' Picks the feature, presses Control Panel and, once the modal panel shows, runs the action on
     ''' it and closes it with its Close button.
     ''' </summary>
-    Private Sub UsePanel(feature As NewFeatureType, action As Action(Of frmControlPanel))
+    Friend Shared Sub UsePanel(main As frmMain, feature As NewFeatureType, action As Action(Of frmControlPanel))
         Find(Of ListBox)(main, "listBox1").SelectedIndex = CInt(feature)
         Dim onIdle As EventHandler = Nothing
         onIdle = Sub(sender, e)

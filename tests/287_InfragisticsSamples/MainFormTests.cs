@@ -12,7 +12,7 @@ using Xunit;
 
 public class MainFormTests
 {
-	private static T Field<T>(object form, string name)
+	internal static T Field<T>(object form, string name)
 	{
 		return (T)form.GetType().GetField(name, BindingFlags.Instance | BindingFlags.NonPublic | BindingFlags.Public).GetValue(form);
 	}
@@ -23,7 +23,7 @@ public class MainFormTests
 	}
 
 	/// <summary>Clicks the tool of the key as the form's ToolClick handler gets it.</summary>
-	private static void Click(Form form, UltraToolbarsManager manager, string key, string handler = "ultraToolbarsManager1_ToolClick")
+	internal static void Click(Form form, UltraToolbarsManager manager, string key, string handler = "ultraToolbarsManager1_ToolClick")
 	{
 		Call(form, handler, manager, new ToolClickEventArgs(manager.Tools[key]));
 	}
@@ -33,7 +33,7 @@ public class MainFormTests
 		get { return new DirectoryInfo(Application.ExecutablePath).Parent.FullName; }
 	}
 
-	private static void Run(Action<MainForm, UltraToolbarsManager> test)
+	internal static void Run(Action<MainForm, UltraToolbarsManager> test)
 	{
 		foreach (string layout in new[] { "ToolbarLayout.dat", "TabbedMdiLayout.dat" })
 			File.Delete(Path.Combine(AppPath, layout));

@@ -12,7 +12,7 @@ using Xunit;
 
 public class MainDialogTests
 {
-	private static T Field<T>(object target, string name)
+	internal static T Field<T>(object target, string name)
 	{
 		return (T)target.GetType().GetField(name, BindingFlags.Instance | BindingFlags.NonPublic | BindingFlags.Public).GetValue(target);
 	}
@@ -33,13 +33,13 @@ public class MainDialogTests
 	}
 
 	/// <summary>Clicks the tool of the key as the form's ToolClick handler gets it.</summary>
-	private static void Click(MainDialog form, string key)
+	internal static void Click(MainDialog form, string key)
 	{
 		UltraToolbarsManager toolbars = Field<UltraToolbarsManager>(form, "ultraToolbarsManager1");
 		Call(form, "ultraToolbarsManager1_ToolClick", toolbars, new ToolClickEventArgs(toolbars.Tools[key]));
 	}
 
-	private static void Run(Action<MainDialog, UltraTabbedMdiManager> test)
+	internal static void Run(Action<MainDialog, UltraTabbedMdiManager> test)
 	{
 		File.Delete(SettingsFile);
 		MainDialog form = new MainDialog();
@@ -446,12 +446,12 @@ public class MainDialogTests
 		});
 	}
 
-	private static Control[] Shown(MainDialog form, string type)
+	internal static Control[] Shown(MainDialog form, string type)
 	{
 		return form.Controls.Cast<Control>().Where(c => c.GetType().Name == type && c.Visible).OrderBy(c => c.Left).ToArray();
 	}
 
-	private static void Mouse(Control control, string on, MouseButtons button, int x, int y)
+	internal static void Mouse(Control control, string on, MouseButtons button, int x, int y)
 	{
 		typeof(Control).GetMethod(on, BindingFlags.Instance | BindingFlags.NonPublic).Invoke(control, new object[] { new MouseEventArgs(button, 1, x, y, 0) });
 	}

@@ -5,7 +5,7 @@ Imports Xunit
 Public Class Issue110TabKeysTests
 
     ' A key pressed on the focused tab control.
-    Private Shared Sub Press(tabs As Control, keyData As Keys)
+    Friend Shared Sub Press(tabs As Control, keyData As Keys)
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tabs, {New KeyEventArgs(keyData)})
     End Sub
 

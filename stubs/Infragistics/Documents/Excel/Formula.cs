@@ -92,6 +92,7 @@ namespace Infragistics.Documents.Excel
 			using (XLWorkbook xl = new XLWorkbook())
 			{
 				IXLCell result = null;
+				System.Collections.Generic.List<IXLCell> formulas = new System.Collections.Generic.List<IXLCell>();
 				foreach (Worksheet worksheet in workbook != null ? (System.Collections.Generic.IEnumerable<Worksheet>)workbook.Worksheets : new[] { targetSheet })
 				{
 					IXLWorksheet sheet = xl.AddWorksheet(worksheet.Name);
@@ -100,7 +101,10 @@ namespace Infragistics.Documents.Excel
 						{
 							IXLCell cell = sheet.Cell(row.Index + 1, entry.Key + 1);
 							if (entry.Value.Formula != null)
+							{
 								SetFormula(cell, entry.Value.Formula.text, entry.Value.Formula.cellReferenceMode);
+								formulas.Add(cell);
+							}
 							else
 								cell.Value = ToCellValue(entry.Value.Value);
 							if (entry.Value == target)
@@ -113,10 +117,43 @@ namespace Infragistics.Documents.Excel
 				}
 				catch (InvalidOperationException)
 				{
-					// A circular reference: like Excel without iterative calculation, the cell gives 0.
-					return 0.0;
+					// A circular reference: like Excel without iterative calculation, the cell gives 0; with it, the formulas are iterated.
+					if (workbook == null || !workbook.IterativeCalculationsEnabled)
+						return 0.0;
+					return FromCellValue(Iterate(formulas, result));
 				}
 			}
+		}
+
+		/// <summary>Excel's iterative calculation, with a workbook's default limits: the formulas start blank and each pass calculates every formula
+		/// over the values of the last pass, until a pass changes no value by more than 0.001, or after 100 passes.</summary>
+		private static XLCellValue Iterate(System.Collections.Generic.List<IXLCell> formulas, IXLCell target)
+		{
+			string[] texts = new string[formulas.Count];
+			for (int i = 0; i < formulas.Count; i++)
+			{
+				texts[i] = formulas[i].FormulaA1;
+				formulas[i].Value = Blank.Value;
+			}
+			for (int pass = 0; pass < 100; pass++)
+			{
+				XLCellValue[] values = new XLCellValue[formulas.Count];
+				for (int i = 0; i < formulas.Count; i++)
+					values[i] = formulas[i].Worksheet.Evaluate(texts[i], formulas[i].Address.ToString());
+				double change = 0;
+				for (int i = 0; i < formulas.Count; i++)
+				{
+					XLCellValue last = formulas[i].Value;
+					if (values[i].IsNumber && last.IsNumber)
+						change = Math.Max(change, Math.Abs(values[i].GetNumber() - last.GetNumber()));
+					else if (values[i].ToString() != last.ToString())
+						change = double.PositiveInfinity;
+					formulas[i].Value = values[i];
+				}
+				if (change <= 0.001)
+					break;
+			}
+			return target.Value;
 		}
 
 		private static XLCellValue ToCellValue(object value)

@@ -84,7 +84,7 @@ namespace Infragistics.Documents.Excel
 		public WorkbookFormat CurrentFormat { get; private set; }
 		public CellReferenceMode CellReferenceMode { get; set; } = CellReferenceMode.A1;
 
-		/// <summary>Kept as set (the calculation engine does not iterate circular references).</summary>
+		/// <summary>Whether a circular reference is calculated by iteration (see Formula.Iterate); otherwise a formula in a cycle gives 0.</summary>
 		public bool IterativeCalculationsEnabled { get; set; }
 		public NamedReferenceCollection NamedReferences { get; } = new NamedReferenceCollection();
 

@@ -399,6 +399,9 @@ namespace Infragistics.Win.UltraWinDock
 				foreach (DockableControlPane pane in this.ControlPanes)
 				{
 					DockableWindow window = pane.DockableWindow;
+					Form floatingForm = this.GetFloatingForm(pane);
+					if (floatingForm != null)
+						floatingForm.Visible = !pane.Closed;
 					if (window == null || pane.IsFloating)
 						continue;
 					if (!pane.Pinned && autoHide != null && window.Parent != autoHide)
@@ -657,7 +660,7 @@ namespace Infragistics.Win.UltraWinDock
 			return this.defaultPaneSettings.DoubleClickAction;
 		}
 
-		/// <summary>A click on a caption button: BeforePaneButtonClick (which may cancel it), the button's action (close the pane, or toggle its pinned state), AfterPaneButtonClick.</summary>
+		/// <summary>A click on a caption button: BeforePaneButtonClick (which may cancel it), the button's action (close the pane, or toggle its pinned state; for the whole tab group where its close or pin button behavior says so), AfterPaneButtonClick.</summary>
 		public void PerformPaneButtonClick(DockableControlPane pane, PaneButton button)
 		{
 			CancelablePaneButtonEventArgs before = new CancelablePaneButtonEventArgs(pane, button);
@@ -665,16 +668,30 @@ namespace Infragistics.Win.UltraWinDock
 				this.BeforePaneButtonClick(this, before);
 			if (before.Cancel)
 				return;
+			List<DockableControlPane> panes = this.ButtonPanes(pane, button);
 			if (button == PaneButton.Close)
-				pane.Close();
+				panes.ForEach(p => p.Close());
 			else if (button == PaneButton.Pin)
 			{
-				if (this.flyoutPane == pane)
+				if (panes.Contains(this.flyoutPane))
 					this.flyoutPane = null;
-				pane.Pinned = !pane.Pinned;
+				bool pinned = !pane.Pinned;
+				panes.ForEach(p => p.Pinned = pinned);
 			}
 			if (this.AfterPaneButtonClick != null)
 				this.AfterPaneButtonClick(this, new PaneButtonEventArgs(pane, button));
+		}
+
+		/// <summary>The panes a close or pin button acts on: the docked panes of a docked pane's tab group where the group's (else the manager's) CloseTabGroup or PinTabGroup says so, else the pane alone.</summary>
+		private List<DockableControlPane> ButtonPanes(DockableControlPane pane, PaneButton button)
+		{
+			DockableGroupPane group = pane.Parent;
+			if (pane.IsFloating || group == null || (group.ChildPaneStyle != ChildPaneStyle.TabGroup && group.ChildPaneStyle != ChildPaneStyle.SlidingGroup))
+				return new List<DockableControlPane> { pane };
+			CloseButtonBehavior close = group.GroupSettings.CloseButtonBehavior != CloseButtonBehavior.Default ? group.GroupSettings.CloseButtonBehavior : this.defaultGroupSettings.CloseButtonBehavior;
+			PinButtonBehavior pin = group.GroupSettings.PinButtonBehavior != PinButtonBehavior.Default ? group.GroupSettings.PinButtonBehavior : this.defaultGroupSettings.PinButtonBehavior;
+			bool wholeGroup = button == PaneButton.Close ? close == CloseButtonBehavior.CloseTabGroup : pin == PinButtonBehavior.PinTabGroup;
+			return wholeGroup ? group.ControlPanes.Where(p => !p.IsFloating).ToList() : new List<DockableControlPane> { pane };
 		}
 
 		/// <summary>Floats a docked pane in a window of its own, or docks a floating one back: BeforeToggleDockState (which may cancel it), then AfterToggleDockState.</summary>
@@ -715,11 +732,12 @@ namespace Infragistics.Win.UltraWinDock
 				this.floatingForms[pane] = form;
 				form.FormClosing += (sender, e) =>
 				{
-					// Closing the floating window docks the pane back.
+					// The floating window's close box closes the pane, as the pane's close button does; the layout then hides the window (it is kept, to show the pane again).
 					if (pane.IsFloating)
 					{
 						e.Cancel = true;
-						this.ToggleDockState(pane);
+						if (this.AllowsClose(pane))
+							this.PerformPaneButtonClick(pane, PaneButton.Close);
 					}
 				};
 				Form hostForm = this.HostControl != null ? this.HostControl.FindForm() : null;

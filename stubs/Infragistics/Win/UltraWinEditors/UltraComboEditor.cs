@@ -12,10 +12,10 @@ namespace Infragistics.Win.UltraWinEditors
 	/// </summary>
 	public class UltraComboEditor : ComboBox, ISupportInitialize, EditorButtonControlBase, IEditorButtonOwner, IProvidesEmbeddableEditor
 	{
-		/// <summary>The control's editor, for a tree or grid that embeds it.</summary>
+		/// <summary>The control's editor (a font name editor's, with its list of names), for a tree or grid that embeds it.</summary>
 		EmbeddableEditorBase IProvidesEmbeddableEditor.Editor
 		{
-			get { return this.Editor; }
+			get { return this.EditorOfButtons; }
 		}
 
 		public TextRenderingMode TextRenderingMode { get; set; }

@@ -73,14 +73,15 @@ namespace Infragistics.Win.UltraWinEditors
 
 		/// <summary>
 		/// The picker draws its face moved right of the left editor buttons, clipped before the right ones, and its own drop-down
-		/// button where it is; with no date (a null Value) its text area is left empty.
+		/// button where it is (DropDownButtonDisplayStyle Never: none, its place left empty); with no date (a null Value) its text area is left empty.
 		/// </summary>
 		protected override void OnPaint(PaintEventArgs e)
 		{
 			int left, right;
 			EditorButtonStrip.Taken(this, out left, out right);
 			left += this.spinLeft;
-			if (left == 0 && !this.isNull)
+			bool noButton = this.DropDownButtonDisplayStyle == ButtonDisplayStyle.Never;
+			if (left == 0 && !this.isNull && !noButton)
 			{
 				base.OnPaint(e);
 				return;
@@ -94,18 +95,22 @@ namespace Infragistics.Win.UltraWinEditors
 			g.TranslateTransform(left, 0);
 			base.OnPaint(new PaintEventArgs(g, this.ClientRectangle));
 			g.Restore(state);
-			if (this.isNull)
-				using (System.Drawing.SolidBrush back = new System.Drawing.SolidBrush(this.BackColor == System.Drawing.SystemColors.Control ? System.Drawing.SystemColors.Window : this.BackColor))
+			using (System.Drawing.SolidBrush back = new System.Drawing.SolidBrush(this.BackColor == System.Drawing.SystemColors.Control ? System.Drawing.SystemColors.Window : this.BackColor))
+			{
+				if (this.isNull)
 					g.FillRectangle(back, System.Drawing.Rectangle.Intersect(text, System.Drawing.Rectangle.Inflate(this.ClientRectangle, -2, -2)));
-			state = g.Save();
-			g.SetClip(drop, System.Drawing.Drawing2D.CombineMode.Intersect);
-			base.OnPaint(new PaintEventArgs(g, drop));
-			g.Restore(state);
+				state = g.Save();
+				g.SetClip(drop, System.Drawing.Drawing2D.CombineMode.Intersect);
+				base.OnPaint(new PaintEventArgs(g, drop));
+				g.Restore(state);
+				if (noButton)
+					g.FillRectangle(back, System.Drawing.Rectangle.Intersect(drop, System.Drawing.Rectangle.Inflate(this.ClientRectangle, -2, -2)));
+			}
 		}
 
 		/// <summary>
 		/// A press on the face moved right of the left buttons reaches the picker where it drew that date part; a press on the
-		/// picker's own arrow drops its calendar down only through DropDown (BeforeDropDown can cancel it).
+		/// picker's own arrow drops its calendar down only through DropDown (BeforeDropDown can cancel it), and not where the button doesn't show.
 		/// </summary>
 		protected override void OnMouseDown(MouseEventArgs e)
 		{
@@ -113,7 +118,7 @@ namespace Infragistics.Win.UltraWinEditors
 			EditorButtonStrip.Taken(this, out left, out right);
 			left += this.spinLeft;
 			bool onArrow = e.X >= this.ClientSize.Width - SystemInformation.VerticalScrollBarWidth - 2;
-			if (onArrow && e.Button == MouseButtons.Left && !this.DropDown())
+			if (onArrow && e.Button == MouseButtons.Left && (this.DropDownButtonDisplayStyle == ButtonDisplayStyle.Never || !this.DropDown()))
 				return;
 			if (left > 0 && !onArrow)
 				e = new MouseEventArgs(e.Button, e.Clicks, e.X - left, e.Y, e.Delta);

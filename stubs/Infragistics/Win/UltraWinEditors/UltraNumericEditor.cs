@@ -12,10 +12,26 @@ namespace Infragistics.Win.UltraWinEditors
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public string NullText { get; set; }
+
+		// A Nullable editor set to null (or DBNull) holds no value: it shows its NullText until a spin or a value gives it one.
+		private bool noValue;
+
 		public new object Value
 		{
-			get { return this.NumericType == NumericType.Double ? (object)decimal.ToDouble(base.Value) : this.DecimalPlaces == 0 ? (object)decimal.ToInt32(base.Value) : base.Value; }
-			set { base.Value = Convert.ToDecimal(value); }
+			get { return this.noValue ? null : this.NumericType == NumericType.Double ? (object)decimal.ToDouble(base.Value) : this.DecimalPlaces == 0 ? (object)decimal.ToInt32(base.Value) : base.Value; }
+			set
+			{
+				bool none = this.Nullable && (value == null || value is DBNull);
+				decimal number = none ? base.Value : Convert.ToDecimal(value);
+				bool changed = none != this.noValue && number == base.Value;
+				this.noValue = none;
+				base.Value = number;
+				if (changed)
+				{
+					this.UpdateEditText();
+					this.OnValueChanged(EventArgs.Empty);
+				}
+			}
 		}
 
 		private decimal minValue;
@@ -99,18 +115,31 @@ namespace Infragistics.Win.UltraWinEditors
 			base.OnLeave(e);
 		}
 
-		/// <summary>A spin step up: past MaxValue it wraps to MinValue with SpinWrap, else stops at MaxValue.</summary>
+		/// <summary>A spin step up: past MaxValue it wraps to MinValue where the editor wraps (Wraps), else stops at MaxValue.</summary>
 		public override void UpButton()
 		{
 			decimal next = base.Value + this.Increment * this.SpinSteps();
-			base.Value = next <= this.maxValue ? next : this.SpinWrap ? this.minValue : this.maxValue;
+			this.Value = next <= this.maxValue ? next : this.Wraps ? this.minValue : this.maxValue;
 		}
 
-		/// <summary>A spin step down: below MinValue it wraps to MaxValue with SpinWrap, else stops at MinValue.</summary>
+		/// <summary>A spin step down: below MinValue it wraps to MaxValue where the editor wraps (Wraps), else stops at MinValue.</summary>
 		public override void DownButton()
 		{
 			decimal next = base.Value - this.Increment * this.SpinSteps();
-			base.Value = next >= this.minValue ? next : this.SpinWrap ? this.maxValue : this.minValue;
+			this.Value = next >= this.minValue ? next : this.Wraps ? this.maxValue : this.minValue;
+		}
+
+		/// <summary>
+		/// Whether a spin past one limit goes on from the other: SpinWrapBehavior (Default takes EditorWithMask.SpinWrapBehaviorDefault)
+		/// Allow wraps, WrapAllowOnValueOnly while the editor holds a value, Disallow never; while neither is set, SpinWrap decides.
+		/// </summary>
+		private bool Wraps
+		{
+			get
+			{
+				SpinWrapBehavior behavior = this.SpinWrapBehavior == SpinWrapBehavior.Default ? EditorWithMask.SpinWrapBehaviorDefault : this.SpinWrapBehavior;
+				return behavior == SpinWrapBehavior.Default ? this.SpinWrap : behavior == SpinWrapBehavior.Allow || (behavior == SpinWrapBehavior.WrapAllowOnValueOnly && !this.noValue);
+			}
 		}
 
 		/// <summary>
@@ -127,13 +156,19 @@ namespace Infragistics.Win.UltraWinEditors
 			string number = this.Text.Replace(this.Prompt.ToString(), string.Empty).Trim(literals.ToCharArray());
 			this.UserEdit = false;
 			if (decimal.TryParse(number, System.Globalization.NumberStyles.Number, System.Globalization.CultureInfo.CurrentCulture, out typed) && typed >= this.minValue && typed <= this.maxValue)
-				base.Value = typed;
+				this.Value = typed;
 			this.UpdateEditText();
 		}
 
 		/// <summary>With a MaskInput the value shows put into the mask as UltraMaskedEdit puts it, less the prompts: "nnn%" shows 300 as "300%".</summary>
 		protected override void UpdateEditText()
 		{
+			if (this.noValue)
+			{
+				this.ChangingText = true;
+				this.Text = this.NullText ?? string.Empty;
+				return;
+			}
 			base.UpdateEditText();
 			if (this.Places.Count == 0)
 				return;
@@ -227,7 +262,7 @@ namespace Infragistics.Win.UltraWinEditors
 		public bool SpinWrap { get; set; }
 		public SpinWrapBehavior SpinWrapBehavior { get; set; }
 
-		/// <summary>Whether the editor may hold no value (the stand-in keeps the setting).</summary>
+		/// <summary>Whether the editor may hold no value (Value set to null).</summary>
 		public bool Nullable { get; set; }
 		public SpinButtonIntervalSettings SpinButtonIntervalSettings { get; } = new SpinButtonIntervalSettings();
 		public bool AlwaysInEditMode { get; set; }

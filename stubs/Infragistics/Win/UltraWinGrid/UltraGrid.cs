@@ -170,7 +170,7 @@ namespace Infragistics.Win.UltraWinGrid
 				ColumnHeader header = bounds.Key as ColumnHeader;
 				if (header == null || !bounds.Value.Contains(point))
 					continue;
-				if (this.OnHeaderCheckBoxMouseDown(header, bounds.Value, point) || this.OnPinButtonMouseDown(header, bounds.Value, point))
+				if (this.OnHeaderCheckBoxMouseDown(header, bounds.Value, point) || this.OnPinButtonMouseDown(header, bounds.Value, point) || this.OnSwapButtonMouseDown(header, bounds.Value, point))
 					return;
 				if (this.AllowsRowSummaries(header.Column) && point.X >= bounds.Value.Right - this.LineHeight)
 				{
@@ -1676,6 +1676,12 @@ namespace Infragistics.Win.UltraWinGrid
 						{
 							DrawPinButton(e.Graphics, pin.Value, this.IsFixedColumn(bounds.Key));
 							right = Math.Min(right, pin.Value.Left - 2);
+						}
+						Rectangle? swap = this.SwapButtonRect(bounds.Key, cellBounds);
+						if (swap.HasValue)
+						{
+							DrawSwapButton(e.Graphics, swap.Value);
+							right = Math.Min(right, swap.Value.Left - 2);
 						}
 						if (filterButton.HasValue)
 							ControlPaint.DrawComboButton(e.Graphics, filterButton.Value, this.ColumnFiltersOf(captionRows)[bounds.Key].FilterConditions.Count > 0 ? ButtonState.Pushed : ButtonState.Normal);

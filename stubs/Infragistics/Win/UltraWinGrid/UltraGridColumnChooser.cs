@@ -10,30 +10,46 @@ namespace Infragistics.Win.UltraWinGrid
 	/// <summary>
 	/// A checked list of the columns of the current band of the source grid (the first band when none is set): checked shows
 	/// the column, unchecked hides it. Columns excluded from the chooser are left out; a column's chooser caption is shown when
-	/// it has one. Style HiddenColumnsOnly lists only the hidden columns (the default style lists them all). The list fills again when the source grid lays out
-	/// its bound columns or a column's chooser caption or exclusion changes, and a check redraws the grid at once.
+	/// it has one. Styles HiddenColumnsOnly and HiddenColumnsAndChildBands list only the hidden columns (the others list them all); the two
+	/// "AndChildBands" styles also list the band's child bands, whose check shows or hides the band. MultipleBandSupport ShowBandSelectionUI puts
+	/// a list of the grid's bands over the columns, whose pick makes that band the current one; DisplayColumnsFromAllBands lists every band's columns.
+	/// The list fills again when the source grid lays out its bound columns or a column's chooser caption or exclusion changes, and a check redraws
+	/// the grid at once.
 	/// </summary>
 	public class UltraGridColumnChooser : System.Windows.Forms.UserControl, ISupportInitialize
 	{
 		private readonly CheckedListBox list = new CheckedListBox { Dock = DockStyle.Fill, CheckOnClick = true };
-		private readonly List<UltraGridColumn> columns = new List<UltraGridColumn>();
+		private readonly ComboBox bandList = new ComboBox { Dock = DockStyle.Top, DropDownStyle = ComboBoxStyle.DropDownList, Visible = false };
+		/// <summary>The columns and child bands listed, in order.</summary>
+		private readonly List<object> items = new List<object>();
 		private UltraGrid sourceGrid;
 		private UltraGridBand currentBand;
 		private ColumnChooserStyle style = ColumnChooserStyle.AllColumnsAndChildBandsWithCheckBoxes;
+		private MultipleBandSupport multipleBandSupport;
 		private bool filling;
 
 		public UltraGridColumnChooser()
 		{
 			this.Controls.Add(this.list);
+			this.Controls.Add(this.bandList);
+			this.bandList.SelectedIndexChanged += (s, e) =>
+			{
+				if (!this.filling && this.bandList.SelectedIndex >= 0 && this.sourceGrid != null)
+					this.CurrentBand = this.sourceGrid.DisplayLayout.Bands[this.bandList.SelectedIndex];
+			};
 			this.list.ItemCheck += (s, e) =>
 			{
-				if (this.filling || e.Index < 0 || e.Index >= this.columns.Count)
+				if (this.filling || e.Index < 0 || e.Index >= this.items.Count)
 					return;
-				this.columns[e.Index].Hidden = e.NewValue != CheckState.Checked;
+				UltraGridColumn column = this.items[e.Index] as UltraGridColumn;
+				if (column != null)
+					column.Hidden = e.NewValue != CheckState.Checked;
+				else
+					((UltraGridBand)this.items[e.Index]).Hidden = e.NewValue != CheckState.Checked;
 				if (this.sourceGrid != null)
 					this.sourceGrid.Invalidate();
 				// A column shown again leaves the list of hidden columns.
-				if (this.style == ColumnChooserStyle.HiddenColumnsOnly && this.IsHandleCreated)
+				if (this.ListsHiddenColumnsOnly && this.IsHandleCreated)
 					this.BeginInvoke((Action)this.Fill);
 			};
 		}
@@ -86,7 +102,17 @@ namespace Infragistics.Win.UltraWinGrid
 			set { this.style = value; this.Fill(); }
 		}
 
-		public MultipleBandSupport MultipleBandSupport { get; set; }
+		public MultipleBandSupport MultipleBandSupport
+		{
+			get { return this.multipleBandSupport; }
+			set { this.multipleBandSupport = value; this.Fill(); }
+		}
+
+		private bool ListsHiddenColumnsOnly
+		{
+			get { return this.style == ColumnChooserStyle.HiddenColumnsOnly || this.style == ColumnChooserStyle.HiddenColumnsAndChildBands; }
+		}
+
 		public bool SyncLookWithSourceGrid { get; set; } = true;
 		public UltraGridLayout DisplayLayout { get; } = new UltraGridLayout();
 		public string StyleLibraryName { get; set; }
@@ -95,7 +121,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The columns listed, in order.</summary>
 		internal IList<UltraGridColumn> ListedColumns
 		{
-			get { return this.columns; }
+			get { return this.items.OfType<UltraGridColumn>().ToList(); }
 		}
 
 		/// <summary>Lists the current band's columns again (the source grid's columns may have changed).</summary>
@@ -110,16 +136,32 @@ namespace Infragistics.Win.UltraWinGrid
 			try
 			{
 				this.list.Items.Clear();
-				this.columns.Clear();
+				this.items.Clear();
+				this.bandList.Items.Clear();
+				this.bandList.Visible = this.multipleBandSupport == MultipleBandSupport.ShowBandSelectionUI;
 				UltraGridBand band = this.CurrentBand;
 				if (band == null)
 					return;
-				foreach (UltraGridColumn column in band.Columns)
+				List<UltraGridBand> bands = this.sourceGrid == null ? new List<UltraGridBand> { band } : this.sourceGrid.DisplayLayout.Bands.Cast<UltraGridBand>().ToList();
+				this.bandList.Items.AddRange(bands.Select(b => (object)(b.Key ?? string.Empty)).ToArray());
+				this.bandList.SelectedIndex = bands.IndexOf(band);
+				bool allBands = this.multipleBandSupport == MultipleBandSupport.DisplayColumnsFromAllBands && bands.Count > 1;
+				bool childBands = this.style == ColumnChooserStyle.AllColumnsAndChildBandsWithCheckBoxes || this.style == ColumnChooserStyle.HiddenColumnsAndChildBands;
+				foreach (UltraGridBand listed in allBands ? bands : new List<UltraGridBand> { band })
 				{
-					if (column.ExcludeFromColumnChooser == ExcludeFromColumnChooser.True || (this.style == ColumnChooserStyle.HiddenColumnsOnly && !column.Hidden))
-						continue;
-					this.columns.Add(column);
-					this.list.Items.Add(string.IsNullOrEmpty(column.ColumnChooserCaption) ? column.Header.Caption : column.ColumnChooserCaption, !column.Hidden);
+					foreach (UltraGridColumn column in listed.Columns)
+					{
+						if (column.ExcludeFromColumnChooser == ExcludeFromColumnChooser.True || (this.ListsHiddenColumnsOnly && !column.Hidden))
+							continue;
+						string caption = string.IsNullOrEmpty(column.ColumnChooserCaption) ? column.Header.Caption : column.ColumnChooserCaption;
+						this.items.Add(column);
+						this.list.Items.Add(allBands ? listed.Key + " - " + caption : caption, !column.Hidden);
+					}
+					foreach (UltraGridBand child in childBands ? bands.Where(b => b.ParentBand == listed) : Enumerable.Empty<UltraGridBand>())
+					{
+						this.items.Add(child);
+						this.list.Items.Add(child.Key, !child.Hidden);
+					}
 				}
 			}
 			finally

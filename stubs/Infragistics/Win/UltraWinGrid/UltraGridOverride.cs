@@ -151,7 +151,9 @@ namespace Infragistics.Win.UltraWinGrid
 				this.Layout.Grid.OnPropertyChanged(new Infragistics.Shared.PropChangeInfo(this, id));
 			this.Repaint();
 		}
-		public AllowColSwapping AllowColSwapping { get; set; }
+		/// <summary>Whether the headers show a swap button (UltraGrid.ColumnSwapping.cs); a change draws the grid again.</summary>
+		public AllowColSwapping AllowColSwapping { get { return this.allowColSwapping; } set { this.allowColSwapping = value; this.Repaint(); } }
+		private AllowColSwapping allowColSwapping;
 		public FixedRowIndicator FixedRowIndicator { get { return this.fixedRowIndicator; } set { this.fixedRowIndicator = value; this.Repaint(); } }
 		private FixedRowIndicator fixedRowIndicator;
 		/// <summary>The width of the columns that have no width of their own (0: they share the grid's width).</summary>

@@ -4,7 +4,7 @@ using System.Collections.Generic;
 
 namespace Infragistics.Win.UltraWinGrid
 {
-	public class UltraGridRowEditTemplate : System.Windows.Forms.Panel, System.ComponentModel.ISupportInitialize, System.ComponentModel.ICustomTypeDescriptor
+	public class UltraGridRowEditTemplate : System.Windows.Forms.Panel, System.ComponentModel.ISupportInitialize, System.ComponentModel.ICustomTypeDescriptor, System.Windows.Forms.IMessageFilter
 	{
 		public void BeginInit()
 		{
@@ -71,6 +71,7 @@ namespace Infragistics.Win.UltraWinGrid
 			this.Visible = false;
 			if (this.host != null && this.Parent == this.host)
 			{
+				System.Windows.Forms.Application.RemoveMessageFilter(this);
 				this.host.Hide();
 				this.Parent = this.homeParent;
 				this.Bounds = this.homeBounds;
@@ -85,7 +86,9 @@ namespace Infragistics.Win.UltraWinGrid
 		private System.Drawing.Rectangle homeBounds;
 
 		/// <summary>Shows the template where it was laid out; where that place is hidden (e.g. a tab page not selected),
-		/// in a window of its own (modeless) titled with the dialog caption, until Close puts it back.</summary>
+		/// in a window of its own titled with the dialog caption, until Close puts it back. By the DisplayMode the window is modeless, or Modal: a dialog
+		/// that holds the grid's form until it closes (a window closed otherwise drops the edits, as Cancel does); Popup: closed as by Cancel at a press
+		/// outside it; AnchoredToRow: placed under the row.</summary>
 		internal void Display()
 		{
 			this.Visible = true;
@@ -112,13 +115,40 @@ namespace Infragistics.Win.UltraWinGrid
 			this.host.ClientSize = this.Size;
 			this.Parent = this.host;
 			this.Location = System.Drawing.Point.Empty;
-			this.host.Show();
+			UltraGrid grid = this.Grid;
+			System.Drawing.Rectangle? row = grid == null || this.Row == null ? null : grid.GetRowRect(this.Row);
+			bool anchored = this.DisplayMode == RowEditTemplateDisplayMode.AnchoredToRow && row != null;
+			this.host.StartPosition = anchored ? System.Windows.Forms.FormStartPosition.Manual : System.Windows.Forms.FormStartPosition.CenterParent;
+			if (anchored)
+				this.host.Location = grid.PointToScreen(new System.Drawing.Point(row.Value.Left, row.Value.Bottom));
+			if (this.DisplayMode == RowEditTemplateDisplayMode.Popup)
+				System.Windows.Forms.Application.AddMessageFilter(this);
+			if (this.DisplayMode != RowEditTemplateDisplayMode.Modal)
+				this.host.Show();
+			else
+			{
+				this.host.ShowDialog(grid == null ? null : grid.FindForm());
+				if (this.Parent == this.host)
+					this.Close(false);
+			}
+		}
+
+		/// <summary>While a Popup template shows in its window, a mouse press on another form closes it, dropping the edits as Cancel does.</summary>
+		bool System.Windows.Forms.IMessageFilter.PreFilterMessage(ref System.Windows.Forms.Message m)
+		{
+			const int LeftButtonDown = 0x201, RightButtonDown = 0x204, MiddleButtonDown = 0x207;
+			System.Windows.Forms.Control target = m.Msg == LeftButtonDown || m.Msg == RightButtonDown || m.Msg == MiddleButtonDown ? System.Windows.Forms.Control.FromHandle(m.HWnd) : null;
+			System.Windows.Forms.Form form = target == null ? null : target.FindForm();
+			if (form != null && form != this.host)
+				this.Close(false);
+			return false;
 		}
 
 		protected override void Dispose(bool disposing)
 		{
 			if (disposing && this.host != null)
 			{
+				System.Windows.Forms.Application.RemoveMessageFilter(this);
 				if (this.Parent == this.host)
 					this.Parent = null;
 				this.host.Dispose();

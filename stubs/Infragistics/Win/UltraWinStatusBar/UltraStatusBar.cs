@@ -122,7 +122,7 @@ namespace Infragistics.Win.UltraWinStatusBar
 			this.Invalidate();
 		}
 
-		/// <summary>Draws the bar's text and each panel sunken in its place: its text, or the control it holds (a Control panel) put there; a progress or zoom panel shows its value, then its progress bar or slider.</summary>
+		/// <summary>Draws the bar's text and each panel sunken in its place: its text, or the control it holds (a Control panel) put there, or (an MDIList panel) its MDI children's buttons; a progress or zoom panel shows its value, then its progress bar or slider.</summary>
 		protected override void OnPaint(PaintEventArgs e)
 		{
 			if (!this.Appearance.BackColor.IsEmpty)
@@ -154,9 +154,72 @@ namespace Infragistics.Win.UltraWinStatusBar
 						hosted.Bounds = inside;
 					continue;
 				}
+				if (panel.Style == PanelStyle.MDIList)
+					foreach (var button in this.MdiButtons(e.Graphics, bounds))
+					{
+						ControlPaint.DrawButton(e.Graphics, button.Item2, button.Item1 == this.mdiForm.ActiveMdiChild ? ButtonState.Pushed : ButtonState.Normal);
+						TextRenderer.DrawText(e.Graphics, button.Item1.Text, this.Font, Rectangle.Inflate(button.Item2, -3, 0), fore,
+							TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.EndEllipsis);
+					}
 				TextRenderer.DrawText(e.Graphics, panel.DisplayText, this.Font, Rectangle.Inflate(bounds, -4, 0), fore,
 					TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.EndEllipsis);
 			}
+		}
+
+		private Form mdiForm;
+
+		/// <summary>
+		/// The buttons of an MDIList panel in its place: one for each open MDI child of the bar's form, by its caption (at most
+		/// 150 wide), left to right in the order they were opened; none while the bar's form has no MDI children. The bar follows
+		/// the children as they open, close, activate and change caption.
+		/// </summary>
+		private System.Collections.Generic.List<System.Tuple<Form, Rectangle>> MdiButtons(Graphics g, Rectangle bounds)
+		{
+			var buttons = new System.Collections.Generic.List<System.Tuple<Form, Rectangle>>();
+			Form form = this.FindForm();
+			if (form != this.mdiForm)
+			{
+				if (this.mdiForm != null)
+					this.mdiForm.MdiChildActivate -= this.OnMdiChildrenChanged;
+				this.mdiForm = form;
+				if (form != null)
+					form.MdiChildActivate += this.OnMdiChildrenChanged;
+			}
+			if (form == null || !form.IsMdiContainer)
+				return buttons;
+			int x = bounds.X + 2;
+			foreach (Form child in form.MdiChildren)
+			{
+				child.TextChanged -= this.OnMdiChildrenChanged;
+				child.TextChanged += this.OnMdiChildrenChanged;
+				child.FormClosed -= this.OnMdiChildrenChanged;
+				child.FormClosed += this.OnMdiChildrenChanged;
+				if (!child.Visible || child.IsDisposed)
+					continue;
+				int width = System.Math.Min(150, TextRenderer.MeasureText(g, child.Text, this.Font).Width + 10);
+				buttons.Add(System.Tuple.Create(child, new Rectangle(x, bounds.Y + 2, System.Math.Min(width, bounds.Right - 2 - x), bounds.Height - 4)));
+				x += width + 2;
+				if (x >= bounds.Right - 2)
+					break;
+			}
+			return buttons;
+		}
+
+		private void OnMdiChildrenChanged(object sender, System.EventArgs e)
+		{
+			this.Invalidate();
+		}
+
+		/// <summary>A click on a button of an MDIList panel activates its MDI child.</summary>
+		protected override void OnMouseClick(MouseEventArgs e)
+		{
+			base.OnMouseClick(e);
+			using (Graphics g = this.CreateGraphics())
+				foreach (var place in this.LayPanels(g))
+					if (place.Item1.Style == PanelStyle.MDIList)
+						foreach (var button in this.MdiButtons(g, place.Item2))
+							if (button.Item2.Contains(e.Location))
+								button.Item1.Activate();
 		}
 	}
 }

@@ -1,5 +1,6 @@
 // Stand-in for the vendor control library (not its code): the tab control's key mappings: Left/Right, Up/Down, PageUp/PageDown
-// with or without Ctrl (and Ctrl+Shift+Tab/Ctrl+Tab) select the previous and next tab (across tab rows), Home and End the first and last.
+// with or without Ctrl (and Ctrl+Shift+Tab/Ctrl+Tab) select the previous and next tab (across tab rows), Home and End the first and last;
+// Enter selects the active tab (where the navigation style asks).
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinTabControl
@@ -18,6 +19,7 @@ namespace Infragistics.Win.UltraWinTabControl
 			this.List.Add(new KeyActionMapping(Keys.PageDown, UltraTabControlAction.SelectNextTab, SpecialKeys.Alt, 0));
 			this.List.Add(new KeyActionMapping(Keys.Tab, UltraTabControlAction.SelectPreviousTab, SpecialKeys.Alt, SpecialKeys.Ctrl | SpecialKeys.Shift));
 			this.List.Add(new KeyActionMapping(Keys.Tab, UltraTabControlAction.SelectNextTab, SpecialKeys.Alt | SpecialKeys.Shift, SpecialKeys.Ctrl));
+			this.List.Add(new KeyActionMapping(Keys.Enter, UltraTabControlAction.SelectActiveTab, SpecialKeys.Alt | SpecialKeys.Ctrl | SpecialKeys.Shift, 0));
 		}
 	}
 }

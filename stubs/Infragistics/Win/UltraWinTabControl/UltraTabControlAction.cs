@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): the key actions of a tab control (PerformAction selects a tab as the keyboard does).
+// Stand-in for the vendor control library (not its code): the key actions of a tab control (PerformAction selects or activates a tab as the keyboard does; SelectActiveTab selects the active tab).
 namespace Infragistics.Win.UltraWinTabControl
 {
 	public enum UltraTabControlAction
@@ -7,5 +7,6 @@ namespace Infragistics.Win.UltraWinTabControl
 		SelectPreviousTab,
 		SelectFirstTab,
 		SelectLastTab,
+		SelectActiveTab,
 	}
 }

@@ -46,7 +46,7 @@ namespace Infragistics.Win.UltraWinTabControl
 		/// <summary>Raised before another tab is selected; a handler can cancel the change.</summary>
 		public event SelectedTabChangingEventHandler SelectedTabChanging;
 
-		/// <summary>Raised before another tab becomes active (the stand-in's active tab is the selected one); a handler can cancel the change.</summary>
+		/// <summary>Raised before another tab becomes active (by selecting it, or by the keys where they only activate); a handler can cancel the change.</summary>
 		public event ActiveTabChangingEventHandler ActiveTabChanging;
 		public event PerformingActionEventHandler PerformingAction;
 		public event PerformedActionEventHandler PerformedAction;
@@ -233,13 +233,34 @@ namespace Infragistics.Win.UltraWinTabControl
 			get { return this.Style; }
 		}
 
-		/// <summary>The stand-in's active tab is its selected tab (setting it raises ActiveTabChanged).</summary>
+		/// <summary>The tab the keyboard is on, drawn with the focus mark: the selected tab, or the tab the keys moved to where
+		/// the navigation style only activates (ActiveTabChanging can cancel a change, ActiveTabChanged follows).</summary>
 		public UltraTab ActiveTab
 		{
-			get { return this.SelectedTab; }
-			set { this.SelectedTab = value; }
+			get { return this.activeTab ?? this.selectedTab; }
+			set
+			{
+				if (this.ActiveTab == value)
+					return;
+				if (this.ActiveTabChanging != null)
+				{
+					ActiveTabChangingEventArgs activeChanging = new ActiveTabChangingEventArgs(value);
+					this.ActiveTabChanging(this, activeChanging);
+					if (activeChanging.Cancel)
+						return;
+				}
+				this.activeTab = value;
+				this.EnsureTabVisible(value);
+				this.Invalidate();
+				if (this.ActiveTabChanged != null)
+					this.ActiveTabChanged(this, new ActiveTabChangedEventArgs { Tab = value });
+			}
 		}
 
+		/// <summary>The active tab where it is not the selected one (set while the keys only activate).</summary>
+		private UltraTab activeTab;
+
+		/// <summary>The selected tab, whose page shows; selecting a tab also makes it the active tab.</summary>
 		public UltraTab SelectedTab
 		{
 			get { return this.selectedTab; }
@@ -247,7 +268,8 @@ namespace Infragistics.Win.UltraWinTabControl
 			{
 				if (this.selectedTab == value)
 					return;
-				if (this.ActiveTabChanging != null)
+				bool activates = value != this.ActiveTab;
+				if (activates && this.ActiveTabChanging != null)
 				{
 					ActiveTabChangingEventArgs activeChanging = new ActiveTabChangingEventArgs(value);
 					this.ActiveTabChanging(this, activeChanging);
@@ -263,11 +285,12 @@ namespace Infragistics.Win.UltraWinTabControl
 				}
 				UltraTab previous = this.selectedTab;
 				this.selectedTab = value;
+				this.activeTab = null;
 				this.selectedInInit = false;
 				this.EnsureTabVisible(value);
 				this.ShowSelectedPage();
 				this.Invalidate();
-				if (this.ActiveTabChanged != null)
+				if (activates && this.ActiveTabChanged != null)
 					this.ActiveTabChanged(this, new ActiveTabChangedEventArgs { Tab = value });
 				if (this.SelectedTabChanged != null)
 					this.SelectedTabChanged(this, new SelectedTabChangedEventArgs { Tab = value, PreviousSelectedTab = previous });
@@ -299,7 +322,7 @@ namespace Infragistics.Win.UltraWinTabControl
 
 		internal void OnTabsCleared()
 		{
-			this.selectedTab = null;
+			this.selectedTab = this.activeTab = null;
 			this.selectedInInit = false;
 			this.Invalidate();
 		}
@@ -900,6 +923,9 @@ namespace Infragistics.Win.UltraWinTabControl
 						}
 						else
 							TextRenderer.DrawText(e.Graphics, item.Tab.Text, this.Font, textBounds, fore, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis | TextFormatFlags.SingleLine);
+						// The focused control marks the active tab (where the keys are).
+						if (item.Tab == this.ActiveTab && this.Focused)
+							ControlPaint.DrawFocusRectangle(e.Graphics, Rectangle.Inflate(bounds, -3, -3));
 						break;
 					case HeaderPart.New:
 						e.Graphics.DrawRectangle(SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
@@ -1067,9 +1093,11 @@ namespace Infragistics.Win.UltraWinTabControl
 				tab.Visible = false;
 		}
 
-		/// <summary>Called when a tab is shown or hidden: a hidden selected tab hands the selection on.</summary>
+		/// <summary>Called when a tab is shown or hidden: a hidden selected tab hands the selection on, a hidden active tab the keyboard back to the selected one.</summary>
 		internal void OnTabVisibleChanged(UltraTab tab)
 		{
+			if (tab == this.activeTab && !tab.Visible)
+				this.activeTab = null;
 			if (tab == this.selectedTab && !tab.Visible)
 			{
 				System.Collections.Generic.List<UltraTab> tabs = new System.Collections.Generic.List<UltraTab>(this.Tabs);

@@ -1,4 +1,4 @@
-// Stand-in for the vendor control library (not its code): a group of tabs of a tabbed MDI manager, with its own settings.
+// Stand-in for the vendor control library (not its code): a group of tabs of a tabbed MDI manager, with its own settings (or a group holding nested groups).
 namespace Infragistics.Win.UltraWinTabbedMdi
 {
 	public class MdiTabGroup
@@ -12,6 +12,9 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 
 		/// <summary>The tabs the group shows.</summary>
 		public MdiTabsCollection Tabs { get; } = new MdiTabsCollection();
+
+		/// <summary>The groups nested in this one (laid out across the way of the groups around it); a group holds tabs or groups, not both.</summary>
+		internal MdiTabGroupsCollection TabGroups { get; } = new MdiTabGroupsCollection();
 
 		/// <summary>The tab whose form the group shows in front of its other tabs' forms.</summary>
 		internal MdiTab SelectedTab { get; set; }

@@ -18,6 +18,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		{
 			this.manager = manager;
 			this.SetStyle(ControlStyles.Selectable, false);
+			this.SetStyle(ControlStyles.ResizeRedraw, true);
 		}
 
 		/// <summary>The group before the splitter.</summary>

@@ -84,6 +84,23 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			}
 		}
 
+		/// <summary>The width that shows the selected tab whole with the strip's buttons (a group shrunk beside a maximized one).</summary>
+		public int CompressedWidth
+		{
+			get
+			{
+				MdiTab tab = this.Group.SelectedTab;
+				if (tab == null)
+					return this.PreferredHeight;
+				DefaultableTabScrollButtons scroll = this.GroupSetting(s => s.ScrollButtons);
+				int buttons = (this.CloseLocation == TabCloseButtonLocation.HeaderArea && this.manager.CanClose(tab) ? ButtonSize + 1 : 0)
+					+ (this.GroupSetting(s => s.ShowTabListButton) == DefaultableBoolean.True ? ButtonSize + 1 : 0)
+					+ (scroll == DefaultableTabScrollButtons.Always || this.Group.Tabs.Count > 1 && scroll != DefaultableTabScrollButtons.None ? 2 * ButtonSize + 1 : 0);
+				using (Font bold = new Font(this.Font, FontStyle.Bold))
+					return this.TabWidth(tab, bold) + buttons + 6;
+			}
+		}
+
 		/// <summary>Whether the tabs sit under the group's forms (a bottom TabOrientation).</summary>
 		public bool AtBottom
 		{

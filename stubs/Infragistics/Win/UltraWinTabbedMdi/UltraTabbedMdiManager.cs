@@ -87,7 +87,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		public event MdiTabGroupEventHandler SplitterDragged;
 		public event MdiTabEventHandler TabActivated;
 
-		/// <summary>Saves the settings and, for each MDI child of the MdiParent, whether it is visible, the PersistedInfo its StoreTab handler gives it (as text) and the tab group and place its tab shows in; then the groups' orientation and extents.</summary>
+		/// <summary>Saves the settings and, for each MDI child of the MdiParent, whether it is visible, the PersistedInfo its StoreTab handler gives it (as text) and the tab group (counted among the groups holding tabs: nested groups come back unnested) and place its tab shows in; then the groups' orientation and extents.</summary>
 		public void SaveAsBinary(System.IO.Stream stream)
 		{
 			System.IO.BinaryWriter writer = new System.IO.BinaryWriter(stream);
@@ -95,6 +95,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			writer.Write((int)this.ViewStyle);
 			Form[] children = this.MdiParent != null ? this.MdiParent.MdiChildren : new Form[0];
 			writer.Write(children.Length);
+			List<MdiTabGroup> groups = this.Leaves();
 			bool grouped = false;
 			for (int i = 0; i < children.Length; i++)
 			{
@@ -109,7 +110,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 					writer.Write(tab.PersistedInfo.ToString());
 				if (group != null)
 				{
-					writer.Write(group.Index);
+					writer.Write(groups.IndexOf(group));
 					writer.Write(shown.Index);
 					grouped = true;
 				}
@@ -117,8 +118,8 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			if (grouped)
 			{
 				writer.Write((int)this.Orientation);
-				writer.Write(this.TabGroups.Count);
-				foreach (MdiTabGroup group in this.TabGroups)
+				writer.Write(groups.Count);
+				foreach (MdiTabGroup group in groups)
 					writer.Write(group.Extent);
 			}
 			writer.Flush();
@@ -351,7 +352,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			get
 			{
 				MdiTab tab = this.ActiveTab;
-				return tab != null && tab.TabGroup != null && tab.TabGroup.Tabs.Count > 1 && this.TabGroups.Count < this.MaxTabGroups;
+				return tab != null && tab.TabGroup != null && tab.TabGroup.Tabs.Count > 1 && this.Leaves().Count < this.MaxTabGroups;
 			}
 		}
 
@@ -548,6 +549,9 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 				if (this.strips.TryGetValue(tab.TabGroup, out strip))
 					strip.EnsureVisible(tab);
 			}
+			// A maximized group follows the active one.
+			if (this.GroupToMaximize != this.maximizedGroup)
+				this.LayoutTabs();
 			this.InvalidateStrips();
 			if (tab == null || tab == this.lastActivatedTab)
 				return;
@@ -643,9 +647,9 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 				this.TabDisplaying(this, new MdiTabEventArgs(tab));
 			MdiTabGroup group = this.lastActivatedTab != null && this.lastActivatedTab != tab ? this.lastActivatedTab.TabGroup : null;
 			if (this.restoringGroup >= 0 && !this.restoredGroups.TryGetValue(this.restoringGroup, out group))
-				this.restoredGroups[this.restoringGroup] = group = this.restoredGroups.Count == 0 && this.TabGroups.Count > 0 ? this.TabGroups[0] : this.CreateGroup(this.TabGroups.Count);
+				this.restoredGroups[this.restoringGroup] = group = this.restoredGroups.Count == 0 && this.FirstGroup != null ? this.FirstGroup : this.CreateGroup(this.TabGroups.Count);
 			if (group == null)
-				group = this.TabGroups.Count > 0 ? this.TabGroups[0] : this.CreateGroup(0);
+				group = this.FirstGroup ?? this.CreateGroup(0);
 			this.HiddenTabs.Remove(tab);
 			group.Tabs.Add(tab);
 			tab.TabGroup = group;
@@ -664,24 +668,99 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 				this.ActivateTab(next);
 		}
 
-		private MdiTabGroup CreateGroup(int index)
+		private MdiTabGroup CreateGroup(int index, MdiTabGroup parent = null)
 		{
-			MdiTabGroup group = new MdiTabGroup();
+			MdiTabGroup group = new MdiTabGroup { Parent = parent };
 			this.HookSettings(group.TabSettings);
 			group.Settings.SubObjectPropChanged += this.OnSettingsChanged;
 			group.Settings.TabAreaAppearance.Changed += this.OnAppearanceChanged;
-			this.TabGroups.Insert(index, group);
+			this.Siblings(group).Insert(index, group);
 			if (this.InitializeTabGroup != null)
 				this.InitializeTabGroup(this, new MdiTabGroupEventArgs(group));
 			this.NotifyPropChange(TabbedMdiPropertyIds.TabGroups);
 			return group;
 		}
 
+		/// <summary>Removes a group left empty. A group then holding one group gives way to it (the groups nested in that one, laid out the way of the groups around, take its place); a single top group holding groups gives way to them, turning the orientation.</summary>
 		private void RemoveGroupIfEmpty(MdiTabGroup group)
 		{
-			if (group.Tabs.Count > 0 || !this.TabGroups.Remove(group))
+			if (group.Tabs.Count > 0 || !this.Siblings(group).Remove(group))
 				return;
+			MdiTabGroup parent = group.Parent, last = parent != null && parent.TabGroups.Count == 1 ? parent.TabGroups[0] : null;
+			if (last != null)
+			{
+				this.Unnest(parent);
+				if (last.TabGroups.Count > 0)
+					this.Unnest(last);
+			}
+			else if (parent == null && this.TabGroups.Count == 1 && this.TabGroups[0].TabGroups.Count > 0)
+			{
+				this.Unnest(this.TabGroups[0]);
+				this.Orientation = this.Orientation == Orientation.Vertical ? Orientation.Horizontal : Orientation.Vertical;
+			}
 			this.NotifyPropChange(TabbedMdiPropertyIds.TabGroups);
+		}
+
+		/// <summary>Puts the groups nested in the group in its place (a single one at its extent).</summary>
+		private void Unnest(MdiTabGroup group)
+		{
+			MdiTabGroupsCollection siblings = this.Siblings(group);
+			int index = group.Index;
+			siblings.Remove(group);
+			if (group.TabGroups.Count == 1)
+				group.TabGroups[0].Extent = group.Extent;
+			foreach (MdiTabGroup nested in new List<MdiTabGroup>(group.TabGroups))
+			{
+				group.TabGroups.Remove(nested);
+				nested.Parent = group.Parent;
+				siblings.Insert(index++, nested);
+			}
+		}
+
+		/// <summary>Puts a new group holding the group in its place, so that a group made beside it lies across the way of the groups around.</summary>
+		private void Nest(MdiTabGroup group)
+		{
+			MdiTabGroupsCollection siblings = this.Siblings(group);
+			MdiTabGroup holder = new MdiTabGroup { Parent = group.Parent, Extent = group.Extent };
+			siblings.Insert(group.Index, holder);
+			siblings.Remove(group);
+			group.Parent = holder;
+			group.Extent = 0;
+			holder.TabGroups.Insert(0, group);
+		}
+
+		/// <summary>The groups the group lies among (the top groups, or those nested with it).</summary>
+		private MdiTabGroupsCollection Siblings(MdiTabGroup group)
+		{
+			return group.Parent != null ? group.Parent.TabGroups : this.TabGroups;
+		}
+
+		/// <summary>How the groups nested in the parent lie: the top ones (no parent) per Orientation, nested ones across the way of the groups around their parent.</summary>
+		private Orientation OrientationIn(MdiTabGroup parent)
+		{
+			return parent == null ? this.Orientation : this.OrientationIn(parent.Parent) == Orientation.Vertical ? Orientation.Horizontal : Orientation.Vertical;
+		}
+
+		/// <summary>The groups holding tabs, in order (nested groups in the place of the group they are nested in).</summary>
+		private List<MdiTabGroup> Leaves(MdiTabGroupsCollection groups = null)
+		{
+			List<MdiTabGroup> leaves = new List<MdiTabGroup>();
+			foreach (MdiTabGroup group in groups ?? this.TabGroups)
+				if (group.TabGroups.Count > 0)
+					leaves.AddRange(this.Leaves(group.TabGroups));
+				else
+					leaves.Add(group);
+			return leaves;
+		}
+
+		/// <summary>The first group holding tabs (none while there is no group).</summary>
+		private MdiTabGroup FirstGroup
+		{
+			get
+			{
+				List<MdiTabGroup> leaves = this.Leaves();
+				return leaves.Count > 0 ? leaves[0] : null;
+			}
 		}
 
 		/// <summary>Moves the tab to the index of the target group (its own group: to another place there); the target selects it when it is the active tab.</summary>
@@ -700,45 +779,48 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			this.NotifyPropChange(TabbedMdiPropertyIds.Tabs);
 		}
 
-		/// <summary>MdiTab.MoveToNewGroup: TabMoving (for a new group its TabGroup is none) can cancel; the group is made at First, Last, or before/after the tab's group.</summary>
-		internal MdiTabGroup MoveTabToNewGroup(MdiTab tab, MdiTabGroupPosition position)
+		/// <summary>MdiTab.MoveToNewGroup: TabMoving (for a new group its TabGroup is none) can cancel; the group is made at First, Last, or before/after the tab's group among the groups it lies among (nested: the tab's group is nested first, the new group across the way of the groups around).</summary>
+		internal MdiTabGroup MoveTabToNewGroup(MdiTab tab, MdiTabGroupPosition position, bool nested = false)
 		{
-			if (tab.TabGroup == null || this.TabGroups.Count >= this.MaxTabGroups)
+			if (tab.TabGroup == null || this.Leaves().Count >= this.MaxTabGroups)
 				return null;
 			MdiTabMovingEventArgs moving = new MdiTabMovingEventArgs(tab, null);
 			if (this.TabMoving != null)
 				this.TabMoving(this, moving);
 			if (moving.Cancel)
 				return null;
+			if (nested)
+				this.Nest(tab.TabGroup);
 			int index;
 			switch (position)
 			{
 				case MdiTabGroupPosition.First: index = 0; break;
 				case MdiTabGroupPosition.Previous: index = tab.TabGroup.Index; break;
 				case MdiTabGroupPosition.Next: index = tab.TabGroup.Index + 1; break;
-				default: index = this.TabGroups.Count; break;
+				default: index = this.Siblings(tab.TabGroup).Count; break;
 			}
-			MdiTabGroup group = this.CreateGroup(index);
+			MdiTabGroup group = this.CreateGroup(index, tab.TabGroup.Parent);
 			this.MoveTab(tab, group);
 			return group;
 		}
 
-		/// <summary>MdiTab.MoveToGroup: moves the tab into the first/last group or the one before/after its own; TabMoving can cancel.</summary>
+		/// <summary>MdiTab.MoveToGroup: moves the tab into the first/last group or the one before/after its own (among the groups holding tabs); TabMoving can cancel.</summary>
 		internal void MoveTabToGroup(MdiTab tab, MdiTabGroupPosition position)
 		{
 			if (tab.TabGroup == null)
 				return;
+			List<MdiTabGroup> groups = this.Leaves();
 			int index;
 			switch (position)
 			{
 				case MdiTabGroupPosition.First: index = 0; break;
-				case MdiTabGroupPosition.Last: index = this.TabGroups.Count - 1; break;
-				case MdiTabGroupPosition.Next: index = tab.TabGroup.Index + 1; break;
-				default: index = tab.TabGroup.Index - 1; break;
+				case MdiTabGroupPosition.Last: index = groups.Count - 1; break;
+				case MdiTabGroupPosition.Next: index = groups.IndexOf(tab.TabGroup) + 1; break;
+				default: index = groups.IndexOf(tab.TabGroup) - 1; break;
 			}
-			if (index < 0 || index >= this.TabGroups.Count || this.TabGroups[index] == tab.TabGroup)
+			if (index < 0 || index >= groups.Count || groups[index] == tab.TabGroup)
 				return;
-			MdiTabGroup target = this.TabGroups[index];
+			MdiTabGroup target = groups[index];
 			MdiTabMovingEventArgs moving = new MdiTabMovingEventArgs(tab, target);
 			if (this.TabMoving != null)
 				this.TabMoving(this, moving);
@@ -811,8 +893,8 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 
 		/// <summary>
 		/// Lays the groups out over the MDI client, one under another (Orientation Horizontal) or side by side (Vertical), each as
-		/// long as its extent with a splitter between: the group's tab strip on the parent form over the client's edge of the group,
-		/// its forms borderless in the rest, the selected tab's form in front of the others.
+		/// long as its extent with a splitter between (LayoutGroups): the group's tab strip on the parent form over the client's edge
+		/// of the group, its forms borderless in the rest, the selected tab's form in front of the others.
 		/// </summary>
 		private void LayoutTabs()
 		{
@@ -821,6 +903,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			this.layingOut = true;
 			try
 			{
+				this.maximizedGroup = this.GroupToMaximize;
 				if (!this.Enabled)
 				{
 					this.RemoveStrips();
@@ -833,88 +916,158 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 					this.borderStyles.Clear();
 					return;
 				}
+				List<MdiTabGroup> groups = this.Leaves();
 				foreach (MdiTabGroup group in new List<MdiTabGroup>(this.strips.Keys))
-					if (!this.TabGroups.Contains(group))
+					if (!groups.Contains(group))
 					{
 						this.strips[group].Visible = false;
 						this.spareStrips.Add(this.strips[group]);
 						this.strips.Remove(group);
 					}
-				int count = this.TabGroups.Count, splitterWidth = System.Math.Max(0, this.SplitterWidth);
-				for (int i = System.Math.Max(0, count - 1); i < this.splitters.Count; i++)
-					this.splitters[i].Visible = false;
 				Rectangle client = this.mdiClient.ClientRectangle;
-				if (count == 0 || client.Width <= 0 || client.Height <= 0)
-					return;
-				int border = (this.mdiClient.Width - client.Width) / 2;
-				Point origin = new Point(this.mdiClient.Left + border, this.mdiClient.Top + border);
-				bool sideBySide = this.Orientation == Orientation.Vertical;
-				this.FitExtents((sideBySide ? client.Width : client.Height) - splitterWidth * (count - 1));
-				int position = 0;
-				for (int i = 0; i < count; i++)
+				int used = 0;
+				if (groups.Count > 0 && client.Width > 0 && client.Height > 0)
 				{
-					MdiTabGroup group = this.TabGroups[i];
-					Rectangle bounds = sideBySide ? new Rectangle(position, 0, group.Extent, client.Height) : new Rectangle(0, position, client.Width, group.Extent);
-					MdiTabGroupStrip strip;
-					bool added = !this.strips.TryGetValue(group, out strip);
-					if (added && this.spareStrips.Count > 0)
-					{
-						this.strips[group] = strip = this.spareStrips[this.spareStrips.Count - 1];
-						this.spareStrips.Remove(strip);
-						strip.Group = group;
-						strip.Visible = true;
-					}
-					else if (added)
-					{
-						this.strips[group] = strip = new MdiTabGroupStrip(this, group);
-						this.mdiParent.Controls.Add(strip);
-					}
-					int height = System.Math.Min(strip.PreferredHeight, bounds.Height);
-					Rectangle stripBounds = new Rectangle(bounds.X, strip.AtBottom ? bounds.Bottom - height : bounds.Y, bounds.Width, height);
-					Rectangle content = new Rectangle(bounds.X, strip.AtBottom ? bounds.Y : bounds.Y + height, bounds.Width, bounds.Height - height);
-					stripBounds.Offset(origin);
-					strip.Bounds = stripBounds;
-					this.RaiseOverClient(strip);
-					strip.Invalidate();
-					foreach (MdiTab tab in group.Tabs)
-					{
-						Form form = tab.Form;
-						if (!this.borderStyles.ContainsKey(form))
-							this.borderStyles[form] = new KeyValuePair<FormBorderStyle, Rectangle>(form.FormBorderStyle, form.Bounds);
-						if (form.WindowState != FormWindowState.Normal)
-							form.WindowState = FormWindowState.Normal;
-						if (form.FormBorderStyle != FormBorderStyle.None)
-							form.FormBorderStyle = FormBorderStyle.None;
-						form.Bounds = content;
-					}
-					if (group.SelectedTab == null || group.SelectedTab.TabGroup != group)
-						group.SelectedTab = group.Tabs.Count > 0 ? group.Tabs[0] : null;
-					this.BringForward(group);
-					if (added)
-						strip.EnsureVisible(group.SelectedTab);
-					if (i < count - 1)
-					{
-						if (this.splitters.Count <= i)
-						{
-							this.splitters.Add(new MdiTabGroupSplitter(this));
-							this.mdiParent.Controls.Add(this.splitters[i]);
-						}
-						MdiTabGroupSplitter splitter = this.splitters[i];
-						splitter.Group = group;
-						splitter.Upright = sideBySide;
-						Rectangle splitterBounds = sideBySide ? new Rectangle(bounds.Right, 0, splitterWidth, client.Height) : new Rectangle(0, bounds.Bottom, client.Width, splitterWidth);
-						splitterBounds.Offset(origin);
-						splitter.Bounds = splitterBounds;
-						splitter.Visible = splitterWidth > 0;
-						this.RaiseOverClient(splitter);
-					}
-					position += group.Extent + splitterWidth;
+					int border = (this.mdiClient.Width - client.Width) / 2;
+					this.LayoutGroups(this.TabGroups, null, client, new Point(this.mdiClient.Left + border, this.mdiClient.Top + border), ref used);
 				}
+				for (int i = used; i < this.splitters.Count; i++)
+					this.splitters[i].Visible = false;
 			}
 			finally
 			{
 				this.layingOut = false;
 			}
+		}
+
+		/// <summary>The group the last layout maximized (none).</summary>
+		private MdiTabGroup maximizedGroup;
+
+		/// <summary>The group to fill the MDI area: the active tab's group, while AllowMaximize and IsActiveTabGroupMaximized are on and there are other groups.</summary>
+		private MdiTabGroup GroupToMaximize
+		{
+			get
+			{
+				MdiTab tab = this.ActiveTab ?? this.lastActivatedTab;
+				return this.Enabled && this.AllowMaximize && this.IsActiveTabGroupMaximized && tab != null && tab.TabGroup != null && this.Leaves().Count > 1 ? tab.TabGroup : null;
+			}
+		}
+
+		/// <summary>
+		/// Lays the groups out in the area of the MDI client (the strips and splitters offset by the origin, on the parent form),
+		/// one under another or side by side (OrientationIn the parent), each as long as its extent with a splitter between; a
+		/// group holding groups lays them out in its part. While a group is maximized there are no splitters, and the group on its
+		/// way takes all the length but what the others take: shrunk to their tab strips (Compressed, the default), or none (Normal).
+		/// </summary>
+		private void LayoutGroups(MdiTabGroupsCollection groups, MdiTabGroup parent, Rectangle area, Point origin, ref int used)
+		{
+			bool sideBySide = this.OrientationIn(parent) == Orientation.Vertical;
+			int count = groups.Count, length = sideBySide ? area.Width : area.Height, on = -1;
+			int splitterWidth = this.maximizedGroup != null ? 0 : System.Math.Max(0, this.SplitterWidth);
+			for (MdiTabGroup group = this.maximizedGroup; group != null; group = group.Parent)
+				if (group.Parent == parent)
+					on = group.Index;
+			int[] extents = on < 0 ? this.FitExtents(groups, length - splitterWidth * (count - 1)) : new int[count];
+			if (on >= 0)
+			{
+				extents[on] = length;
+				for (int i = 0; i < count; i++)
+					if (i != on)
+						extents[on] -= extents[i] = this.MaximizedTabGroupDisplayStyle == MaximizedMdiTabGroupDisplayStyle.Normal ? 0 : this.CompressedExtent(groups[i], sideBySide);
+				extents[on] = System.Math.Max(0, extents[on]);
+			}
+			int position = 0;
+			for (int i = 0; i < count; i++)
+			{
+				MdiTabGroup group = groups[i];
+				Rectangle bounds = sideBySide ? new Rectangle(area.X + position, area.Y, extents[i], area.Height) : new Rectangle(area.X, area.Y + position, area.Width, extents[i]);
+				if (group.TabGroups.Count > 0)
+					this.LayoutGroups(group.TabGroups, group, bounds, origin, ref used);
+				else
+					this.LayoutGroup(group, bounds, origin);
+				if (i < count - 1 && this.maximizedGroup == null)
+				{
+					if (this.splitters.Count <= used)
+					{
+						this.splitters.Add(new MdiTabGroupSplitter(this));
+						this.mdiParent.Controls.Add(this.splitters[used]);
+					}
+					MdiTabGroupSplitter splitter = this.splitters[used++];
+					splitter.Group = group;
+					splitter.Upright = sideBySide;
+					Rectangle splitterBounds = sideBySide ? new Rectangle(bounds.Right, area.Y, splitterWidth, area.Height) : new Rectangle(area.X, bounds.Bottom, area.Width, splitterWidth);
+					splitterBounds.Offset(origin);
+					splitter.Bounds = splitterBounds;
+					splitter.Visible = splitterWidth > 0;
+					this.RaiseOverClient(splitter);
+				}
+				position += extents[i] + splitterWidth;
+			}
+		}
+
+		/// <summary>Lays out a group holding tabs: its tab strip over the client's edge of its bounds (none where they are empty), its forms borderless in the rest, the selected tab's form in front of the others.</summary>
+		private void LayoutGroup(MdiTabGroup group, Rectangle bounds, Point origin)
+		{
+			bool added = !this.strips.ContainsKey(group);
+			MdiTabGroupStrip strip = this.StripOf(group);
+			int height = System.Math.Min(strip.PreferredHeight, bounds.Height);
+			Rectangle stripBounds = new Rectangle(bounds.X, strip.AtBottom ? bounds.Bottom - height : bounds.Y, bounds.Width, height);
+			Rectangle content = new Rectangle(bounds.X, strip.AtBottom ? bounds.Y : bounds.Y + height, bounds.Width, bounds.Height - height);
+			// Forms without room go to the client's corner under the strips (Mono keeps a form 2 pixels big, which past the client's edge would scroll it).
+			if (content.Width <= 0 || content.Height <= 0)
+				content = Rectangle.Empty;
+			stripBounds.Offset(origin);
+			strip.Bounds = stripBounds;
+			strip.Visible = bounds.Width > 0 && bounds.Height > 0;
+			this.RaiseOverClient(strip);
+			strip.Invalidate();
+			foreach (MdiTab tab in group.Tabs)
+			{
+				Form form = tab.Form;
+				if (!this.borderStyles.ContainsKey(form))
+					this.borderStyles[form] = new KeyValuePair<FormBorderStyle, Rectangle>(form.FormBorderStyle, form.Bounds);
+				if (form.WindowState != FormWindowState.Normal)
+					form.WindowState = FormWindowState.Normal;
+				if (form.FormBorderStyle != FormBorderStyle.None)
+					form.FormBorderStyle = FormBorderStyle.None;
+				form.Bounds = content;
+			}
+			if (group.SelectedTab == null || group.SelectedTab.TabGroup != group)
+				group.SelectedTab = group.Tabs.Count > 0 ? group.Tabs[0] : null;
+			this.BringForward(group);
+			if (added || this.maximizedGroup != null)
+				strip.EnsureVisible(group.SelectedTab);
+		}
+
+		/// <summary>The group's tab strip (for a group that has none yet, a spare one, else a new one on the parent form).</summary>
+		private MdiTabGroupStrip StripOf(MdiTabGroup group)
+		{
+			MdiTabGroupStrip strip;
+			if (this.strips.TryGetValue(group, out strip))
+				return strip;
+			if (this.spareStrips.Count > 0)
+			{
+				strip = this.spareStrips[this.spareStrips.Count - 1];
+				this.spareStrips.Remove(strip);
+				strip.Group = group;
+			}
+			else
+			{
+				strip = new MdiTabGroupStrip(this, group);
+				this.mdiParent.Controls.Add(strip);
+			}
+			return this.strips[group] = strip;
+		}
+
+		/// <summary>What a group takes beside a maximized group in Compressed style: its tab strip's height (one under another) or the width that shows its selected tab (side by side); a group holding groups, the most one of them takes.</summary>
+		private int CompressedExtent(MdiTabGroup group, bool sideBySide)
+		{
+			int extent = 0;
+			foreach (MdiTabGroup nested in group.TabGroups)
+				extent = System.Math.Max(extent, this.CompressedExtent(nested, sideBySide));
+			if (group.TabGroups.Count == 0)
+				extent = sideBySide ? this.StripOf(group).CompressedWidth : this.StripOf(group).PreferredHeight;
+			return extent;
 		}
 
 		/// <summary>Puts the strip or splitter in front of the MDI client it lies over, but not in front of what the parent shows over the client (a flown-out dock pane).</summary>
@@ -925,24 +1078,27 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 				this.mdiParent.Controls.SetChildIndex(control, client);
 		}
 
-		/// <summary>Gives the groups extents that fill the length: equal shares while a group has none yet, else their extents scaled.</summary>
-		private void FitExtents(int length)
+		/// <summary>Shares the length among the groups: equal shares while a group has none yet, else their extents scaled; the shares become their extents unless a group is maximized.</summary>
+		private int[] FitExtents(MdiTabGroupsCollection groups, int length)
 		{
 			int sum = 0;
 			bool unset = false;
-			foreach (MdiTabGroup group in this.TabGroups)
+			foreach (MdiTabGroup group in groups)
 			{
 				unset |= group.Extent <= 0;
 				sum += group.Extent;
 			}
+			int[] extents = new int[groups.Count];
 			int left = length;
-			for (int i = 0; i < this.TabGroups.Count; i++)
+			for (int i = 0; i < groups.Count; i++)
 			{
-				MdiTabGroup group = this.TabGroups[i];
-				int extent = i == this.TabGroups.Count - 1 ? left : unset ? length / this.TabGroups.Count : (int)((long)group.Extent * length / sum);
-				group.Extent = System.Math.Max(0, extent);
-				left -= group.Extent;
+				MdiTabGroup group = groups[i];
+				int extent = i == groups.Count - 1 ? left : unset ? length / groups.Count : (int)((long)group.Extent * length / sum);
+				left -= extents[i] = System.Math.Max(0, extent);
+				if (this.maximizedGroup == null)
+					group.Extent = extents[i];
 			}
+			return extents;
 		}
 
 		/// <summary>
@@ -1026,12 +1182,14 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 				this.TabClosed(this, new MdiTabEventArgs(tab));
 		}
 
-		/// <summary>The tab's context menu: Close, and the new-group and move items that apply; InitializeContextMenu can add items or cancel it.</summary>
+		/// <summary>The tab's context menu: Close, Maximize (where AllowMaximize is on and there are other groups: ticked while the active group is maximized, it activates the tab and turns that over), and the new-group and move items that apply; InitializeContextMenu can add items or cancel it.</summary>
 		internal void ShowContextMenu(MdiTab tab, Control control, Point point)
 		{
 			ContextMenu menu = new ContextMenu();
 			if (this.CanClose(tab))
 				menu.MenuItems.Add("&Close", (sender, e) => this.CloseTab(tab));
+			if (this.AllowMaximize && this.Leaves().Count > 1)
+				menu.MenuItems.Add(new MenuItem("Ma&ximize", (sender, e) => { this.ActivateTab(tab); this.IsActiveTabGroupMaximized = !this.IsActiveTabGroupMaximized; }) { Checked = this.IsActiveTabGroupMaximized });
 			this.AddGroupItems(menu, tab, true);
 			MdiTabContextMenuEventArgs args = new MdiTabContextMenuEventArgs(tab, menu);
 			if (this.InitializeContextMenu != null)
@@ -1040,30 +1198,33 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 				menu.Show(control, point);
 		}
 
-		/// <summary>New Horizontal/Vertical Tab Group where the tab's group has another tab and another group may be made (in the groups' orientation once there are two), and the move items.</summary>
+		/// <summary>New Horizontal/Vertical Tab Group where the tab's group has another tab and another group may be made (once there are two, in the way the tab's group lies among its groups, or either way where AllowNestedTabGroups is True), and the move items.</summary>
 		private void AddGroupItems(ContextMenu menu, MdiTab tab, bool moves)
 		{
 			MdiTabGroup group = tab.TabGroup;
 			List<MenuItem> items = new List<MenuItem>();
-			bool more = group.Tabs.Count > 1 && this.TabGroups.Count < this.MaxTabGroups, one = this.TabGroups.Count == 1;
-			if (more && this.AllowHorizontalTabGroups && (one || this.Orientation == Orientation.Horizontal))
+			List<MdiTabGroup> groups = this.Leaves();
+			bool more = group.Tabs.Count > 1 && groups.Count < this.MaxTabGroups, either = groups.Count == 1 || this.AllowNestedTabGroups == DefaultableBoolean.True;
+			Orientation along = this.OrientationIn(group.Parent);
+			if (more && this.AllowHorizontalTabGroups && (either || along == Orientation.Horizontal))
 				items.Add(new MenuItem("New Hori&zontal Tab Group", (sender, e) => this.NewGroup(tab, Orientation.Horizontal)));
-			if (more && this.AllowVerticalTabGroups && (one || this.Orientation == Orientation.Vertical))
+			if (more && this.AllowVerticalTabGroups && (either || along == Orientation.Vertical))
 				items.Add(new MenuItem("New &Vertical Tab Group", (sender, e) => this.NewGroup(tab, Orientation.Vertical)));
-			if (moves && group.Index > 0)
+			if (moves && groups.IndexOf(group) > 0)
 				items.Add(new MenuItem("Move to P&revious Tab Group", (sender, e) => tab.MoveToGroup(MdiTabGroupPosition.Previous)));
-			if (moves && group.Index < this.TabGroups.Count - 1)
+			if (moves && groups.IndexOf(group) < groups.Count - 1)
 				items.Add(new MenuItem("Move to &Next Tab Group", (sender, e) => tab.MoveToGroup(MdiTabGroupPosition.Next)));
 			if (items.Count > 0 && menu.MenuItems.Count > 0)
 				menu.MenuItems.Add("-");
 			menu.MenuItems.AddRange(items.ToArray());
 		}
 
+		/// <summary>Moves the tab into a new group after its own, the way given: the first two groups take that orientation; across the way the tab's group lies, the group is nested.</summary>
 		private void NewGroup(MdiTab tab, Orientation orientation)
 		{
 			if (this.TabGroups.Count == 1)
 				this.Orientation = orientation;
-			tab.MoveToNewGroup(MdiTabGroupPosition.Next);
+			this.MoveTabToNewGroup(tab, MdiTabGroupPosition.Next, this.OrientationIn(tab.TabGroup.Parent) != orientation);
 		}
 
 		/// <summary>A tab drag starts: TabDragging can cancel it.</summary>
@@ -1164,7 +1325,8 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		/// <summary>A splitter let go after moving: the group before it and the next one get the new extents (each at least 24 pixels) unless TabGroupResizing cancels; then TabGroupResized and SplitterDragged.</summary>
 		internal void ResizeGroups(MdiTabGroup group, int moved)
 		{
-			MdiTabGroup next = group.Index + 1 < this.TabGroups.Count ? this.TabGroups[group.Index + 1] : null;
+			MdiTabGroupsCollection siblings = this.Siblings(group);
+			MdiTabGroup next = group.Index + 1 < siblings.Count ? siblings[group.Index + 1] : null;
 			MdiTabGroup[] groups = { group, next };
 			MdiTabGroupResizingEventArgs resizing = null;
 			if (next != null && moved != 0)

@@ -1535,12 +1535,14 @@ namespace Infragistics.Win.UltraWinTree
 			return text.Replace("\r\n", " ").Replace('\r', ' ').Replace('\n', ' ');
 		}
 
-		/// <summary>A drop-down button is shown for list and date editors when ShowEditorButtons resolves to Always.</summary>
+		/// <summary>A drop-down button is shown for list and date editors when ShowEditorButtons resolves to Always, or to ActiveAndHotTracked on the active node and the node under the mouse
+		/// (EditMode shows it only in the edit control).</summary>
 		private bool ShowsEditorButton(UltraTreeNode node)
 		{
 			EmbeddableEditorBase editor = this.GetNodeEditor(node);
+			ShowEditorButtons show = this.ResolveSetting(node, o => o.ShowEditorButtons, ShowEditorButtons.Default);
 			return (editor is EditorWithCombo || editor is DateTimeEditor)
-				&& this.ResolveSetting(node, o => o.ShowEditorButtons, ShowEditorButtons.Default) == ShowEditorButtons.Always;
+				&& (show == ShowEditorButtons.Always || show == ShowEditorButtons.ActiveAndHotTracked && (node == this.activeNode || node == this.hotNode));
 		}
 
 		/// <summary>The node's resolved appearance: its own, its level's, then the tree's node appearance (before it, the hot-tracking appearance for the node under the mouse where HotTracking resolves to True, the selected, active and expanded appearances of a node in that state).</summary>
@@ -1623,7 +1625,9 @@ namespace Infragistics.Win.UltraWinTree
 			this.EnsureVisible(node);
 			Rectangle label = this.GetLabelBounds(node);
 			EmbeddableEditorBase editor = this.GetNodeEditor(node);
-			this.editList = editor != null && editor.DefaultOwner != null ? editor.DefaultOwner.GetValueList(node) as ValueList : null;
+			// The edit control has the editor's drop-down button (a font name editor's list of names) unless ShowEditorButtons resolves to Never.
+			bool button = this.ResolveSetting(node, o => o.ShowEditorButtons, ShowEditorButtons.Default) != ShowEditorButtons.Never;
+			this.editList = editor != null && editor.DefaultOwner != null ? editor.DefaultOwner.GetValueList(node) as ValueList : editor is FontNameEditor && button ? ((FontNameEditor)editor).ValueList : null;
 			string mask = this.GetEditMask(node);
 			if (this.editList != null)
 			{
@@ -1633,7 +1637,7 @@ namespace Infragistics.Win.UltraWinTree
 				combo.SelectedItem = this.GetDisplayText(node);
 				this.labelEditor = combo;
 			}
-			else if (editor is ColorPickerEditor)
+			else if (editor is ColorPickerEditor && button)
 			{
 				// A colour editor drops down the named colours, each with its swatch; the node takes the picked colour's name.
 				ComboBox combo = new ComboBox { DropDownStyle = ComboBoxStyle.DropDownList, DrawMode = DrawMode.OwnerDrawFixed };
@@ -1646,8 +1650,8 @@ namespace Infragistics.Win.UltraWinTree
 			}
 			else if (editor is DateTimeEditor)
 			{
-				// A date editor edits in a date editor control: the owner's mask lays the date out, its drop-down calendar picks a date.
-				UltraWinEditors.UltraDateTimeEditor picker = new UltraWinEditors.UltraDateTimeEditor { MaskInput = mask, Font = this.Font };
+				// A date editor edits in a date editor control: the owner's mask lays the date out, its drop-down calendar (where the button shows) picks a date.
+				UltraWinEditors.UltraDateTimeEditor picker = new UltraWinEditors.UltraDateTimeEditor { MaskInput = mask, Font = this.Font, DropDownButtonDisplayStyle = button ? Infragistics.Win.ButtonDisplayStyle.Always : Infragistics.Win.ButtonDisplayStyle.Never };
 				DateTime date;
 				if (DateTime.TryParse(node.Text, out date))
 					picker.Value = date;
@@ -1674,7 +1678,7 @@ namespace Infragistics.Win.UltraWinTree
 			this.editNode = node;
 			this.Controls.Add(this.labelEditor);
 			this.labelEditor.Focus();
-			if (editor is ColorPickerEditor)
+			if (editor is ColorPickerEditor && button)
 				((ComboBox)this.labelEditor).DroppedDown = true;
 			return true;
 		}
