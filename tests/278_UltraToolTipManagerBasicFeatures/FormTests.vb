@@ -157,12 +157,17 @@ Public Class FormTests
         Using bitmap As New Bitmap(4, 4)
             bitmap.Save(path, Imaging.ImageFormat.Png)
         End Using
-        Run(Sub(form, manager)
-                form.openFileDialog1.FileName = path
-                Raise(form.openFileDialog1, "OnFileOk", New CancelEventArgs())
-                Assert.Equal(New Size(4, 4), manager.Appearance.Image.Size)
-                Assert.Equal(path, form.txtCustomImage.Text)
-            End Sub)
+        ' The image is deleted afterwards: Mono's file dialogs make thumbnails of the images in the folder they show (the temp folder), and 247's save dialog can deadlock in that.
+        Try
+            Run(Sub(form, manager)
+                    form.openFileDialog1.FileName = path
+                    Raise(form.openFileDialog1, "OnFileOk", New CancelEventArgs())
+                    Assert.Equal(New Size(4, 4), manager.Appearance.Image.Size)
+                    Assert.Equal(path, form.txtCustomImage.Text)
+                End Sub)
+        Finally
+            IO.File.Delete(path)
+        End Try
     End Sub
 
     <Fact>

@@ -184,14 +184,22 @@ namespace UltraToolTipManager_Basic_Features.Tests
             string path = Path.Combine(Path.GetTempPath(), "tooltip-image-test-cs.png");
             using (Bitmap bitmap = new Bitmap(4, 4))
                 bitmap.Save(path, System.Drawing.Imaging.ImageFormat.Png);
-            Run((form, manager) =>
+            // The image is deleted afterwards: Mono's file dialogs make thumbnails of the images in the folder they show (the temp folder), and 247's save dialog can deadlock in that.
+            try
             {
-                OpenFileDialog dialog = F<OpenFileDialog>(form, "openFileDialog1");
-                dialog.FileName = path;
-                Raise(dialog, "OnFileOk", new CancelEventArgs());
-                Assert.Equal(new Size(4, 4), ((Image)manager.Appearance.Image).Size);
-                Assert.Equal(path, F<UltraTextEditor>(form, "txtCustomImage").Text);
-            });
+                Run((form, manager) =>
+                {
+                    OpenFileDialog dialog = F<OpenFileDialog>(form, "openFileDialog1");
+                    dialog.FileName = path;
+                    Raise(dialog, "OnFileOk", new CancelEventArgs());
+                    Assert.Equal(new Size(4, 4), ((Image)manager.Appearance.Image).Size);
+                    Assert.Equal(path, F<UltraTextEditor>(form, "txtCustomImage").Text);
+                });
+            }
+            finally
+            {
+                File.Delete(path);
+            }
         }
 
         [Fact]
