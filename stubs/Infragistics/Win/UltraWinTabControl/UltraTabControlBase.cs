@@ -240,15 +240,8 @@ namespace Infragistics.Win.UltraWinTabControl
 			get { return this.activeTab ?? this.selectedTab; }
 			set
 			{
-				if (this.ActiveTab == value)
+				if (this.ActiveTab == value || this.ActiveTabChangeCancelled(value))
 					return;
-				if (this.ActiveTabChanging != null)
-				{
-					ActiveTabChangingEventArgs activeChanging = new ActiveTabChangingEventArgs(value);
-					this.ActiveTabChanging(this, activeChanging);
-					if (activeChanging.Cancel)
-						return;
-				}
 				this.activeTab = value;
 				this.EnsureTabVisible(value);
 				this.Invalidate();
@@ -260,6 +253,16 @@ namespace Infragistics.Win.UltraWinTabControl
 		/// <summary>The active tab where it is not the selected one (set while the keys only activate).</summary>
 		private UltraTab activeTab;
 
+		/// <summary>Raises ActiveTabChanging for the tab about to become active; true when a handler cancelled the change.</summary>
+		private bool ActiveTabChangeCancelled(UltraTab value)
+		{
+			if (this.ActiveTabChanging == null)
+				return false;
+			ActiveTabChangingEventArgs activeChanging = new ActiveTabChangingEventArgs(value);
+			this.ActiveTabChanging(this, activeChanging);
+			return activeChanging.Cancel;
+		}
+
 		/// <summary>The selected tab, whose page shows; selecting a tab also makes it the active tab.</summary>
 		public UltraTab SelectedTab
 		{
@@ -269,13 +272,8 @@ namespace Infragistics.Win.UltraWinTabControl
 				if (this.selectedTab == value)
 					return;
 				bool activates = value != this.ActiveTab;
-				if (activates && this.ActiveTabChanging != null)
-				{
-					ActiveTabChangingEventArgs activeChanging = new ActiveTabChangingEventArgs(value);
-					this.ActiveTabChanging(this, activeChanging);
-					if (activeChanging.Cancel)
-						return;
-				}
+				if (activates && this.ActiveTabChangeCancelled(value))
+					return;
 				if (this.SelectedTabChanging != null)
 				{
 					SelectedTabChangingEventArgs changing = new SelectedTabChangingEventArgs(value);
