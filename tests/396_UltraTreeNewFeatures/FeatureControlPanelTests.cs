@@ -9,7 +9,7 @@ using Xunit;
 
 public class FeatureControlPanelTests : IDisposable
 {
-    private readonly frmMain main = new frmMain();
+    internal readonly frmMain main = new frmMain();
 
     public FeatureControlPanelTests()
     {
@@ -22,14 +22,14 @@ public class FeatureControlPanelTests : IDisposable
         main.Close();
     }
 
-    static T Find<T>(Form form, string name) where T : Control
+    internal static T Find<T>(Form form, string name) where T : Control
     {
         return (T)form.Controls.Find(name, true).Single();
     }
 
     // Picks the feature, presses Control Panel and, once the modal panel shows, runs the action on
     // it and closes it with its Close button.
-    void UsePanel(NewFeatureType feature, Action<frmControlPanel> action)
+    internal void UsePanel(NewFeatureType feature, Action<frmControlPanel> action)
     {
         Find<ListBox>(main, "listBox1").SelectedIndex = (int)feature;
         EventHandler onIdle = null;
@@ -46,7 +46,7 @@ public class FeatureControlPanelTests : IDisposable
         Find<Button>(main, "button1").PerformClick();
     }
 
-    UltraTree Tree
+    internal UltraTree Tree
     {
         get { return Find<UltraTree>(main, "ultraTree1"); }
     }

@@ -17,7 +17,7 @@ Public Class PrintDemoTests
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
 
     ' A designer field of the form (a WithEvents field is a property over a hidden field).
-    Private Shared Function Member(Of T)(owner As Object, name As String) As T
+    Friend Shared Function Member(Of T)(owner As Object, name As String) As T
         Dim prop = owner.GetType().GetProperty(name, Flags)
         If prop IsNot Nothing Then Return DirectCast(prop.GetValue(owner), T)
         Return DirectCast(owner.GetType().GetField(name, Flags).GetValue(owner), T)
@@ -31,7 +31,7 @@ Public Class PrintDemoTests
         form.GetType().GetMethod("tbMain_ToolClick", Flags).Invoke(form, {manager, New ToolClickEventArgs(tool)})
     End Sub
 
-    Private Shared Sub Run(test As Action(Of MainDialog, CalendarInfoDialog))
+    Friend Shared Sub Run(test As Action(Of MainDialog, CalendarInfoDialog))
         Dim form As New MainDialog()
         Try
             form.Show()

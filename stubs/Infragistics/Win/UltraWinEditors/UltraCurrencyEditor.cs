@@ -136,11 +136,15 @@ namespace Infragistics.Win.UltraWinEditors
 		/// <summary>Raised when Value changes.</summary>
 		public event System.EventHandler ValueChanged;
 
-		/// <summary>An amount typed into the editor becomes its Value when the editor is left; text that is no amount (an emptied box) shows the Value again.</summary>
+		/// <summary>
+		/// An amount typed into the editor becomes its Value when the editor is left; text that is no amount (an emptied box), or an
+		/// amount below MinValue or above MaxValue (limits apply once MinValue is below MaxValue, as in Spin), shows the Value again.
+		/// </summary>
 		protected override void OnLeave(EventArgs e)
 		{
 			decimal typed;
-			if (decimal.TryParse(this.Text, System.Globalization.NumberStyles.Currency, System.Globalization.CultureInfo.CurrentCulture, out typed))
+			if (decimal.TryParse(this.Text, System.Globalization.NumberStyles.Currency, System.Globalization.CultureInfo.CurrentCulture, out typed)
+				&& (this.MinValue >= this.MaxValue || (typed >= this.MinValue && typed <= this.MaxValue)))
 				this.Value = typed;
 			else
 				this.Text = this.value.ToString(this.FormatString);

@@ -14,6 +14,12 @@ namespace Infragistics.Win.UltraWinEditors
 			get { return ((IEditorButtonOwner)this).ButtonEditor; }
 		}
 
+		/// <summary>The control shows as a control does (by its type's name), not as the picker underneath (by its date).</summary>
+		public override string ToString()
+		{
+			return this.GetType().FullName;
+		}
+
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsLeft { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		public Infragistics.Win.UltraWinEditors.EditorButtonsCollection ButtonsRight { get; } = new Infragistics.Win.UltraWinEditors.EditorButtonsCollection();
 		private bool isNull, settingValue;

@@ -12,6 +12,12 @@ namespace Infragistics.Win.UltraWinEditors
 			this.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed;
 		}
 
+		/// <summary>The control shows as a control does (by its type's name), not as the combo underneath.</summary>
+		public override string ToString()
+		{
+			return this.GetType().FullName;
+		}
+
 		private readonly System.Collections.Generic.Dictionary<string, Font> fonts = new System.Collections.Generic.Dictionary<string, Font>();
 
 		/// <summary>The list draws each font name, in its own font while the editor's ShowFontNamesInFont is on.</summary>

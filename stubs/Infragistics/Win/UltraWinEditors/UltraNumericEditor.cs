@@ -144,7 +144,8 @@ namespace Infragistics.Win.UltraWinEditors
 
 		/// <summary>
 		/// A typed number (with a MaskInput, the text less the prompts and the mask's literals around it) becomes the value; one below
-		/// MinValue or above MaxValue, or text that is no number, is refused: the editor keeps its value and shows it again.
+		/// MinValue or above MaxValue, or text that is no number, is refused: the editor keeps its value and shows it again. A Nullable
+		/// editor left empty holds no value.
 		/// </summary>
 		protected override void ValidateEditText()
 		{
@@ -155,7 +156,9 @@ namespace Infragistics.Win.UltraWinEditors
 					literals += place[1];
 			string number = this.Text.Replace(this.Prompt.ToString(), string.Empty).Trim(literals.ToCharArray());
 			this.UserEdit = false;
-			if (decimal.TryParse(number, System.Globalization.NumberStyles.Number, System.Globalization.CultureInfo.CurrentCulture, out typed) && typed >= this.minValue && typed <= this.maxValue)
+			if (this.Nullable && number.Length == 0)
+				this.Value = null;
+			else if (decimal.TryParse(number, System.Globalization.NumberStyles.Number, System.Globalization.CultureInfo.CurrentCulture, out typed) && typed >= this.minValue && typed <= this.maxValue)
 				this.Value = typed;
 			this.UpdateEditText();
 		}

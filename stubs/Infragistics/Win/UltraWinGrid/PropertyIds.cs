@@ -18,5 +18,6 @@ namespace Infragistics.Win.UltraWinGrid
 		VisiblePosition,
 		ColumnChooserCaption,
 		ExcludeFromColumnChooser,
+		Hidden,
 	}
 }

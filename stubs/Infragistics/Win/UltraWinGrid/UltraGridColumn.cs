@@ -90,8 +90,8 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The field of the list objects this column shows (null for an unbound column).</summary>
 		internal PropertyDescriptor Property { get; set; }
 
-		/// <summary>A chaptered column is never shown.</summary>
-		public bool Hidden { get { return this.hidden || this.IsChaptered; } set { this.hidden = value; } }
+		/// <summary>A chaptered column is never shown. A change tells the grid's PropertyChanged listeners (its column choosers check it again).</summary>
+		public bool Hidden { get { return this.hidden || this.IsChaptered; } set { this.hidden = value; this.NotifyChanged(PropertyIds.Hidden); } }
 		private bool hidden;
 		/// <summary>Whether the column hides while its group is collapsed (on unless set off).</summary>
 		public bool HiddenWhenParentGroupCollapsed { get; set; } = true;

@@ -13,8 +13,8 @@ namespace Infragistics.Win.UltraWinGrid
 	/// it has one. Styles HiddenColumnsOnly and HiddenColumnsAndChildBands list only the hidden columns (the others list them all); the two
 	/// "AndChildBands" styles also list the band's child bands, whose check shows or hides the band. MultipleBandSupport ShowBandSelectionUI puts
 	/// a list of the grid's bands over the columns, whose pick makes that band the current one; DisplayColumnsFromAllBands lists every band's columns.
-	/// The list fills again when the source grid lays out its bound columns or a column's chooser caption or exclusion changes, and a check redraws
-	/// the grid at once.
+	/// The list fills again when the source grid lays out its bound columns or a column's chooser caption, exclusion or hiding changes, and a check
+	/// redraws the grid at once.
 	/// </summary>
 	public class UltraGridColumnChooser : System.Windows.Forms.UserControl, ISupportInitialize
 	{
@@ -48,9 +48,6 @@ namespace Infragistics.Win.UltraWinGrid
 					((UltraGridBand)this.items[e.Index]).Hidden = e.NewValue != CheckState.Checked;
 				if (this.sourceGrid != null)
 					this.sourceGrid.Invalidate();
-				// A column shown again leaves the list of hidden columns.
-				if (this.ListsHiddenColumnsOnly && this.IsHandleCreated)
-					this.BeginInvoke((Action)this.Fill);
 			};
 		}
 
@@ -74,11 +71,14 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
-		/// <summary>A column's chooser caption or exclusion changed: the list fills again.</summary>
+		/// <summary>A column's chooser caption or exclusion changed: the list fills again. A column was hidden or shown (by this list,
+		/// another chooser, a header drag or code): the list fills again once the check that may have done it is over.</summary>
 		private void OnSourcePropertyChanged(object sender, Infragistics.Win.PropertyChangedEventArgs e)
 		{
 			if (e.ChangeInfo.FindPropId(PropertyIds.ColumnChooserCaption) != null || e.ChangeInfo.FindPropId(PropertyIds.ExcludeFromColumnChooser) != null)
 				this.Fill();
+			else if (e.ChangeInfo.FindPropId(PropertyIds.Hidden) != null && this.IsHandleCreated)
+				this.BeginInvoke((Action)this.Fill);
 		}
 
 		/// <summary>The source grid's columns are bound: the list fills once the layout's other handlers have set them up.</summary>

@@ -72,9 +72,10 @@ namespace Infragistics.Win.UltraWinGrid
 			if (this.host != null && this.Parent == this.host)
 			{
 				System.Windows.Forms.Application.RemoveMessageFilter(this);
-				this.host.Hide();
 				this.Parent = this.homeParent;
 				this.Bounds = this.homeBounds;
+				// Closed, not hidden: Mono gives a dialog's disabled forms back only when it closes.
+				this.host.Close();
 			}
 			this.Grid = null;
 			if (grid != null)
@@ -86,9 +87,8 @@ namespace Infragistics.Win.UltraWinGrid
 		private System.Drawing.Rectangle homeBounds;
 
 		/// <summary>Shows the template where it was laid out; where that place is hidden (e.g. a tab page not selected),
-		/// in a window of its own titled with the dialog caption, until Close puts it back. By the DisplayMode the window is modeless, or Modal: a dialog
-		/// that holds the grid's form until it closes (a window closed otherwise drops the edits, as Cancel does); Popup: closed as by Cancel at a press
-		/// outside it; AnchoredToRow: placed under the row.</summary>
+		/// in a window of its own titled with the dialog caption, until Close puts it back (a window closed otherwise drops the edits, as Cancel does). By the DisplayMode
+		/// the window is modeless, or Modal: a dialog that holds the grid's form until it closes; Popup: closed as by Cancel at a press outside it; AnchoredToRow: placed under the row.</summary>
 		internal void Display()
 		{
 			this.Visible = true;
@@ -101,12 +101,18 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 			if (this.host == null)
 			{
-				this.host = new System.Windows.Forms.Form { ShowInTaskbar = false, StartPosition = System.Windows.Forms.FormStartPosition.CenterParent };
 				// The window goes with the form the template was laid out on.
 				System.Windows.Forms.Form home = this.FindForm();
 				if (home != null)
 					home.Disposed += (sender, e) => this.Dispose();
 			}
+			// A new window each time: Mono keeps a window once shown among the open forms, which a later dialog disables with the rest.
+			this.host = new System.Windows.Forms.Form { ShowInTaskbar = false, StartPosition = System.Windows.Forms.FormStartPosition.CenterParent };
+			this.host.FormClosing += (sender, e) =>
+			{
+				if (this.Parent == sender)
+					this.Close(false);
+			};
 			this.homeParent = this.Parent;
 			this.homeBounds = this.Bounds;
 			this.host.Text = this.DialogSettings.Caption;
@@ -123,14 +129,12 @@ namespace Infragistics.Win.UltraWinGrid
 				this.host.Location = grid.PointToScreen(new System.Drawing.Point(row.Value.Left, row.Value.Bottom));
 			if (this.DisplayMode == RowEditTemplateDisplayMode.Popup)
 				System.Windows.Forms.Application.AddMessageFilter(this);
+			System.Windows.Forms.Form owner = grid == null ? null : grid.FindForm();
 			if (this.DisplayMode != RowEditTemplateDisplayMode.Modal)
-				this.host.Show();
+				this.host.Show(owner);
 			else
-			{
-				this.host.ShowDialog(grid == null ? null : grid.FindForm());
-				if (this.Parent == this.host)
-					this.Close(false);
-			}
+				using (this.host)
+					this.host.ShowDialog(owner);
 		}
 
 		/// <summary>While a Popup template shows in its window, a mouse press on another form closes it, dropping the edits as Cancel does.</summary>

@@ -36,7 +36,8 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		/// <summary>
 		/// One spin step (direction +1 or -1) of the date by SpinButtonIncrementValue (1 while unset) units; past the last date (the
-		/// CalendarInfo's, else the picker's) it goes on from the first with SpinWrap, else stops there, and the same before the first.
+		/// CalendarInfo's, else the picker's) it goes on from the first with SpinWrap, else stops there, and the same before the first
+		/// (days are compared: a date with a time of day reaches the last day).
 		/// </summary>
 		private void Spin(int direction)
 		{
@@ -48,9 +49,9 @@ namespace Infragistics.Win.UltraWinSchedule
 				: this.SpinButtonIncrement == SpinIncrementUnit.Years ? date.AddYears(n) : date.AddDays(n);
 			DateTime first = this.CalendarInfo != null ? this.CalendarInfo.MinDate : this.MinDate;
 			DateTime last = this.CalendarInfo != null ? this.CalendarInfo.MaxDate : this.MaxDate;
-			if (date > last)
+			if (date.Date > last.Date)
 				date = this.SpinWrap ? first : last;
-			else if (date < first)
+			else if (date.Date < first.Date)
 				date = this.SpinWrap ? last : first;
 			this.Value = date;
 		}

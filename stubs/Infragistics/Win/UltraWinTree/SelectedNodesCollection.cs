@@ -56,9 +56,11 @@ namespace Infragistics.Win.UltraWinTree
 			return a.Count.CompareTo(b.Count);
 		}
 
+		/// <summary>Goes over the nodes selected when the loop starts, so that a loop may change the selection (e.g. a
+		/// check handler that rebuilds the tree).</summary>
 		public IEnumerator<UltraTreeNode> GetEnumerator()
 		{
-			return this.nodes.GetEnumerator();
+			return new List<UltraTreeNode>(this.nodes).GetEnumerator();
 		}
 
 		IEnumerator IEnumerable.GetEnumerator()

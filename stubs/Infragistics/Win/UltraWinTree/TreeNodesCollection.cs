@@ -181,6 +181,7 @@ namespace Infragistics.Win.UltraWinTree
 			if (this.nodes.Remove(node))
 			{
 				node.ParentCollection = null;
+				node.FormerControl = this.Tree;
 				if (this.Tree != null)
 				{
 					this.Tree.SelectedNodes.Remove(node);

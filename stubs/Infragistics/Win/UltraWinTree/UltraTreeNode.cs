@@ -136,6 +136,10 @@ namespace Infragistics.Win.UltraWinTree
 
 		internal TreeNodesCollection ParentCollection { get; set; }
 
+		/// <summary>The tree the node was last taken out of. A node taken out while its tree's handlers run (a check handler that
+		/// rebuilds the tree while a loop goes over the selection) still reports its check changes there.</summary>
+		internal UltraTree FormerControl { get; set; }
+
 		/// <summary>The collection the node is in.</summary>
 		public TreeNodesCollection ParentNodesCollection
 		{
@@ -232,7 +236,7 @@ namespace Infragistics.Win.UltraWinTree
 			get { return this.checkedState; }
 			set
 			{
-				UltraTree tree = this.Control;
+				UltraTree tree = this.Control ?? this.FormerControl;
 				NodeStyle style = tree != null ? tree.ResolveSetting(this, o => o.NodeStyle, NodeStyle.Default) : NodeStyle.Default;
 				bool own = style == NodeStyle.CheckBox || style == NodeStyle.CheckBoxTriState || style == NodeStyle.OptionButton;
 				List<UltraTreeNode> affected = new List<UltraTreeNode>();
