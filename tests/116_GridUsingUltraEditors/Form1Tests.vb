@@ -8,7 +8,7 @@ Imports Xunit
 
 Public Class Form1Tests
 
-    Private Shared Function Find(Of T As Control)(form As Form, name As String) As T
+    Friend Shared Function Find(Of T As Control)(form As Form, name As String) As T
         Return DirectCast(form.Controls.Find(name, True)(0), T)
     End Function
 
@@ -45,7 +45,7 @@ Public Class Form1Tests
     End Sub
 
     ' A left press on the cell, as the mouse gives it.
-    Private Shared Sub ClickCell(grid As UltraGrid, cell As UltraGridCell)
+    Friend Shared Sub ClickCell(grid As UltraGrid, cell As UltraGridCell)
         Dim r = cell.GetUIElement(Nothing, Nothing).Rect
         GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)})
     End Sub

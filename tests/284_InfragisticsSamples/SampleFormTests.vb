@@ -50,6 +50,7 @@ Public Class SampleFormTests
                 Dim header = grid.DisplayLayout.Bands(0).Columns("CategoryName").Header
                 Dim r = header.GetUIElement().Rect
                 GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + 5, 0)})
+                GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + 5, 0)})
                 Dim names = grid.Rows.Select(Function(row) CStr(row.Cells("CategoryName").Value)).ToList()
                 Assert.Equal(names.OrderByDescending(Function(n) n).ToList(), names)
                 Assert.Equal(SortIndicator.Descending, header.Column.SortIndicator)

@@ -1030,6 +1030,13 @@ Public Class FormsBTests
         GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)})
     End Sub
 
+    ' A left click (press and release) at the middle of the grid element.
+    Private Shared Sub ClickAt(ByVal g As UltraGrid, ByVal element As Infragistics.Win.UIElement)
+        PressAt(g, element)
+        Dim r As Rectangle = element.Rect
+        GetType(Control).GetMethod("OnMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)})
+    End Sub
+
     Private Shared Function Texts(ByVal g As UltraGrid, ByVal key As String) As List(Of String)
         Return g.Rows.Cast(Of UltraGridRow)().Where(Function(r) Not r.HiddenResolved).Select(Function(r) r.Cells(key).Text).ToList()
     End Function
@@ -1250,9 +1257,9 @@ Public Class FormsBTests
             f.Show()
             Dim g As UltraGrid = Grid(f)
             Dim header As Infragistics.Win.UltraWinGrid.ColumnHeader = g.DisplayLayout.Bands(0).Columns("Name").Header
-            PressAt(g, header.GetUIElement())
+            ClickAt(g, header.GetUIElement())
             Assert.Equal(Texts(g, "Name").OrderBy(Function(n) n).ToList(), Texts(g, "Name"))
-            PressAt(g, header.GetUIElement())
+            ClickAt(g, header.GetUIElement())
             Assert.Equal(Texts(g, "Name").OrderByDescending(Function(n) n).ToList(), Texts(g, "Name"))
         Finally
             f.Dispose()

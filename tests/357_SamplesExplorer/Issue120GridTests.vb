@@ -53,6 +53,7 @@ Public Class Issue120GridTests
                             Dim header As HeaderBase = grid.DisplayLayout.Bands(0).Columns(name).Header
                             Dim r As Rectangle = grid.DisplayLayout.UIElement.GetDescendant(GetType(HeaderUIElement), header).Rect
                             GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + r.Height \ 2, 0)})
+                            GetType(Control).GetMethod("OnMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + r.Height \ 2, 0)})
                         End Sub
             press("Col2")
             Assert.Equal({"Col2"}, grid.Selected.Columns.Select(Function(h) h.Column.Key))

@@ -24,6 +24,7 @@ Public Class Issue130ColumnPinningRightTests
             Dim pressPin = Sub()
                                Dim r As Rectangle = headerRect("Departure_City")
                                GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.Right - 5, r.Y + r.Height \ 2, 0)})
+                               GetType(Control).GetMethod("OnMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.Right - 5, r.Y + r.Height \ 2, 0)})
                            End Sub
             Field(Of UltraOptionSet)(form, "optDepartureCity").Value = True
             ' Its header is not fixed: the column stays between Shuttle_ID and Arrival_City.

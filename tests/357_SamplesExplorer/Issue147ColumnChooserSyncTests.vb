@@ -31,7 +31,7 @@ Public Class Issue147ColumnChooserSyncTests
     End Sub
 
     ''' <summary>Lets the messages run until the list's item shows the check (fails after 20 seconds).</summary>
-    Private Shared Sub WaitUntilChecked(ByVal list As CheckedListBox, ByVal caption As String, ByVal check As Boolean)
+    Friend Shared Sub WaitUntilChecked(ByVal list As CheckedListBox, ByVal caption As String, ByVal check As Boolean)
         Dim watch As Stopwatch = Stopwatch.StartNew()
         Do Until list.GetItemChecked(list.Items.IndexOf(caption)) = check OrElse watch.Elapsed.TotalSeconds > 20
             Application.DoEvents()

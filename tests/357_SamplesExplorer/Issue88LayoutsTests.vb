@@ -83,6 +83,7 @@ Public Class Issue88LayoutsTests
             Dim header As Rectangle = headers.First(Function(h) h.Key Is column.Header).Value
             Dim pin As Rectangle = CType(GetType(UltraGrid).GetMethod("PinButtonRect", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {column, header}), Rectangle?).Value
             GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, pin.X + 2, pin.Y + 2, 0)})
+            GetType(Control).GetMethod("OnMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, pin.X + 2, pin.Y + 2, 0)})
             Assert.True(column.Header.Fixed)
             ' The first row, active since the grid was bound, would show in the active row's colours.
             grid.ActiveRow = Nothing

@@ -13,7 +13,7 @@ namespace Infragistics.Win.UltraDataGridView
 		{
 		}
 
-		private sealed class CalendarCell : DataGridViewTextBoxCell
+		internal sealed class CalendarCell : DataGridViewTextBoxCell
 		{
 			public override Type EditType
 			{
@@ -80,8 +80,10 @@ namespace Infragistics.Win.UltraDataGridView
 				return keyData == Keys.Left || keyData == Keys.Right || keyData == Keys.Up || keyData == Keys.Down;
 			}
 
+			/// <summary>The combo takes the focus, so that the keys reach its date's parts (Mono's grid focuses only its own text box).</summary>
 			public void PrepareEditingControlForEdit(bool selectAll)
 			{
+				this.Focus();
 			}
 
 			/// <summary>A date the user types or picks marks the cell changed.</summary>

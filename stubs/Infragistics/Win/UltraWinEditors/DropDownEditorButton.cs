@@ -40,7 +40,7 @@ namespace Infragistics.Win.UltraWinEditors
 			return control != null && buttonsOfControls.TryGetValue(control, out button) ? button : null;
 		}
 
-		/// <summary>Drops the control down: the owning control raises BeforeEditorButtonDropDown first (a cancel keeps it closed); the control shows under the editor.</summary>
+		/// <summary>Drops the control down: the owning control raises BeforeEditorButtonDropDown first (a cancel keeps it closed); the control shows under the editor and takes the keyboard.</summary>
 		public bool DropDown()
 		{
 			if (this.IsDroppedDown)
@@ -56,18 +56,24 @@ namespace Infragistics.Win.UltraWinEditors
 					this.control.Location = this.control.Parent.PointToClient(editor.Parent.PointToScreen(new System.Drawing.Point(editor.Left, editor.Bottom)));
 				this.control.Visible = true;
 				this.control.BringToFront();
+				this.control.Focus();
 			}
 			return true;
 		}
 
-		/// <summary>Closes the drop-down: the control hides and the owning control raises AfterEditorButtonCloseUp.</summary>
+		/// <summary>Closes the drop-down: the control hides (giving the keyboard back to the editor) and the owning control raises AfterEditorButtonCloseUp.</summary>
 		public void CloseUp()
 		{
 			if (!this.IsDroppedDown)
 				return;
 			this.IsDroppedDown = false;
 			if (this.control != null)
+			{
+				// The keyboard goes back to the editor where the control had it.
+				if (this.control.ContainsFocus && this.Owner is Control)
+					((Control)this.Owner).Focus();
 				this.control.Visible = false;
+			}
 			if (this.Owner != null)
 				this.Owner.OnAfterEditorButtonCloseUp(new EditorButtonEventArgs { Button = this });
 		}

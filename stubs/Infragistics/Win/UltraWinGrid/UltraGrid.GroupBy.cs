@@ -256,8 +256,8 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		/// <summary>
-		/// A left press in a grid that shows the group-by box: on a group-by button or a column header's caption it waits for the
-		/// mouse to drag or come up; on a group-by row's expansion indicator it expands or collapses the row; true where it did.
+		/// A left press on a group-by button or a column header's caption waits for the mouse to drag or come up; on a group-by
+		/// row's expansion indicator it expands or collapses the row; true where it did.
 		/// </summary>
 		private bool OnGroupByMouseDown(Point point)
 		{
@@ -282,7 +282,7 @@ namespace Infragistics.Win.UltraWinGrid
 				this.groupByPressPoint = point;
 				return true;
 			}
-			if (!this.ShowsGroupByBox || !(line is RowsCollection))
+			if (!(line is RowsCollection))
 				return false;
 			foreach (KeyValuePair<HeaderBase, Rectangle> bounds in this.GetHeaderBounds())
 			{
@@ -357,7 +357,7 @@ namespace Infragistics.Win.UltraWinGrid
 			bool overBox = this.GroupByBoxRect().Contains(e.Location);
 			if (!this.groupByPressInBox && !dragged)
 				this.OnHeaderMouseDown(this.groupByPressPoint);
-			else if (!this.groupByPressInBox && !overBox && this.DropOnColumnChooser(column, e.Location))
+			else if (!this.groupByPressInBox && this.DropOnColumnChooser(column, e.Location))
 				this.Invalidate();
 			else if (!this.groupByPressInBox && overBox && !column.IsGroupByColumn)
 				this.ChangeGroupBy(column, () => column.Band.SortedColumns.Add(column, column.SortIndicator == SortIndicator.Descending, true));

@@ -2437,7 +2437,7 @@ namespace Infragistics.Win.UltraWinGrid
 				};
 				control = picker;
 			}
-			else if (!filterCell && cell.Column.EditorComponent is Infragistics.Win.UltraWinEditors.UltraWinCalc.UltraCalculatorDropDown)
+			else if (!filterCell && (cell.Column.EditorComponent ?? cell.Column.EditorControl) is Infragistics.Win.UltraWinEditors.UltraWinCalc.UltraCalculatorDropDown)
 			{
 				// A calculator column's cell is edited in a calculator drop-down: its arrow (or F4) drops a calculator down whose result goes in the cell.
 				ComboBox calculator = new Infragistics.Win.UltraWinEditors.UltraWinCalc.UltraCalculatorDropDown { Text = typed ?? Convert.ToString(cell.Value) };

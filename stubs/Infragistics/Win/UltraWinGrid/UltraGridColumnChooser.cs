@@ -2,6 +2,7 @@
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
+using System.Drawing;
 using System.Linq;
 using System.Windows.Forms;
 
@@ -14,7 +15,7 @@ namespace Infragistics.Win.UltraWinGrid
 	/// "AndChildBands" styles also list the band's child bands, whose check shows or hides the band. MultipleBandSupport ShowBandSelectionUI puts
 	/// a list of the grid's bands over the columns, whose pick makes that band the current one; DisplayColumnsFromAllBands lists every band's columns.
 	/// The list fills again when the source grid lays out its bound columns or a column's chooser caption, exclusion or hiding changes, and a check
-	/// redraws the grid at once.
+	/// redraws the grid at once. An item dragged out of the list and dropped on the source grid is checked; a drag that ends elsewhere changes nothing.
 	/// </summary>
 	public class UltraGridColumnChooser : System.Windows.Forms.UserControl, ISupportInitialize
 	{
@@ -27,6 +28,10 @@ namespace Infragistics.Win.UltraWinGrid
 		private ColumnChooserStyle style = ColumnChooserStyle.AllColumnsAndChildBandsWithCheckBoxes;
 		private MultipleBandSupport multipleBandSupport;
 		private bool filling;
+		/// <summary>The item pressed in the list (-1 for none), where, and whether the press became a drag.</summary>
+		private int pressIndex = -1;
+		private Point pressPoint;
+		private bool dragging;
 
 		public UltraGridColumnChooser()
 		{
@@ -41,6 +46,12 @@ namespace Infragistics.Win.UltraWinGrid
 			{
 				if (this.filling || e.Index < 0 || e.Index >= this.items.Count)
 					return;
+				// Mono's list checks the item level with the release of a drag: a drag checks nothing there.
+				if (this.dragging)
+				{
+					e.NewValue = e.CurrentValue;
+					return;
+				}
 				UltraGridColumn column = this.items[e.Index] as UltraGridColumn;
 				if (column != null)
 					column.Hidden = e.NewValue != CheckState.Checked;
@@ -48,6 +59,30 @@ namespace Infragistics.Win.UltraWinGrid
 					((UltraGridBand)this.items[e.Index]).Hidden = e.NewValue != CheckState.Checked;
 				if (this.sourceGrid != null)
 					this.sourceGrid.Invalidate();
+			};
+			this.list.MouseDown += (s, e) =>
+			{
+				this.pressIndex = e.Button == MouseButtons.Left ? this.list.IndexFromPoint(e.Location) : -1;
+				this.pressPoint = e.Location;
+				this.dragging = false;
+			};
+			this.list.MouseMove += (s, e) =>
+			{
+				Size drag = SystemInformation.DragSize;
+				if (this.pressIndex >= 0 && e.Button == MouseButtons.Left && (Math.Abs(e.X - this.pressPoint.X) > drag.Width || Math.Abs(e.Y - this.pressPoint.Y) > drag.Height))
+					this.dragging = true;
+			};
+			// Runs after the list's own release (which checked nothing while dragging).
+			this.list.MouseUp += (s, e) =>
+			{
+				Point screen = this.list.PointToScreen(e.Location);
+				int index = this.pressIndex;
+				bool dropped = this.dragging && this.sourceGrid != null && this.sourceGrid.Visible && !this.RectangleToScreen(this.ClientRectangle).Contains(screen)
+					&& this.sourceGrid.RectangleToScreen(this.sourceGrid.ClientRectangle).Contains(screen);
+				this.pressIndex = -1;
+				this.dragging = false;
+				if (dropped)
+					this.list.SetItemChecked(index, true);
 			};
 		}
 

@@ -1683,6 +1683,16 @@ namespace Infragistics.Win.UltraWinTree
 			return true;
 		}
 
+		/// <summary>Drops the label's edit control down: a list its items, a date editor its calendar (through its own drop-down, which BeforeDropDown can cancel).</summary>
+		private void DropDownLabelEditor()
+		{
+			UltraWinEditors.UltraDateTimeEditor picker = this.labelEditor as UltraWinEditors.UltraDateTimeEditor;
+			if (this.labelEditor is ComboBox)
+				((ComboBox)this.labelEditor).DroppedDown = true;
+			else if (picker != null && picker.DropDown())
+				typeof(DateTimePicker).GetMethod("DropDownButtonClicked", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic)?.Invoke(picker, null);
+		}
+
 		/// <summary>Draws a colour of the colour editor's list: its swatch and its name.</summary>
 		private static void OnColorItemDraw(object sender, DrawItemEventArgs e)
 		{
@@ -2415,8 +2425,9 @@ namespace Infragistics.Win.UltraWinTree
 				else
 				{
 					this.ActiveCell = null;
+					bool onEditorButton = element is NodeTextUIElement && elementNode == node && this.ShowsEditorButton(node) && e.X >= element.Rect.Right - 16;
 					// A click on the label of the node that is already active edits the label.
-					if (node == this.activeNode && e.Clicks == 1 && element is NodeTextUIElement && elementNode == node && this.BeginLabelEdit(node))
+					if (node == this.activeNode && !onEditorButton && e.Clicks == 1 && element is NodeTextUIElement && elementNode == node && this.BeginLabelEdit(node))
 					{
 						base.OnMouseDown(e);
 						return;
@@ -2431,6 +2442,13 @@ namespace Infragistics.Win.UltraWinTree
 					// A press on a node of an extended selection keeps the selection, so that its nodes can be dragged together.
 					else if (selectType != SelectType.None && !(extended && node.Selected))
 						node.Selected = true;
+					// A press on the node's editor button edits the label at once, its editor dropped down.
+					if (onEditorButton && node == this.activeNode && e.Clicks == 1 && this.BeginLabelEdit(node))
+					{
+						this.DropDownLabelEditor();
+						base.OnMouseDown(e);
+						return;
+					}
 					this.dragNode = node;
 					this.dragStart = e.Location;
 				}
