@@ -116,7 +116,7 @@ namespace Infragistics.Win.UltraWinEditors
 
 		/// <summary>
 		/// A press on the face moved right of the left buttons reaches the picker where it drew that date part; a press on the
-		/// picker's own arrow drops its calendar down only through DropDown (BeforeDropDown can cancel it), and not where the button doesn't show.
+		/// picker's own arrow drops its calendar down only where BeforeDropDown doesn't cancel it, and not where the button doesn't show.
 		/// </summary>
 		protected override void OnMouseDown(MouseEventArgs e)
 		{
@@ -124,7 +124,7 @@ namespace Infragistics.Win.UltraWinEditors
 			EditorButtonStrip.Taken(this, out left, out right);
 			left += this.spinLeft;
 			bool onArrow = e.X >= this.ClientSize.Width - SystemInformation.VerticalScrollBarWidth - 2;
-			if (onArrow && e.Button == MouseButtons.Left && (this.DropDownButtonDisplayStyle == ButtonDisplayStyle.Never || !this.DropDown()))
+			if (onArrow && e.Button == MouseButtons.Left && (this.DropDownButtonDisplayStyle == ButtonDisplayStyle.Never || !this.MayDropDown()))
 				return;
 			if (left > 0 && !onArrow)
 				e = new MouseEventArgs(e.Button, e.Clicks, e.X - left, e.Y, e.Delta);
@@ -320,6 +320,15 @@ namespace Infragistics.Win.UltraWinEditors
 
 		/// <summary>Drops the editor's own calendar down unless BeforeDropDown is cancelled; true when it dropped down.</summary>
 		public bool DropDown()
+		{
+			if (!this.MayDropDown())
+				return false;
+			this.CallPicker("DropDownButtonClicked");
+			return true;
+		}
+
+		/// <summary>Raises BeforeDropDown; true unless it was cancelled.</summary>
+		private bool MayDropDown()
 		{
 			CancelEventArgs e = new CancelEventArgs();
 			if (this.BeforeDropDown != null)

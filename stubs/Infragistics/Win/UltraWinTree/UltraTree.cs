@@ -1683,14 +1683,13 @@ namespace Infragistics.Win.UltraWinTree
 			return true;
 		}
 
-		/// <summary>Drops the label's edit control down: a list its items, a date editor its calendar (through its own drop-down, which BeforeDropDown can cancel).</summary>
+		/// <summary>Drops the label's edit control down: a list its items, a date editor its calendar (which BeforeDropDown can cancel).</summary>
 		private void DropDownLabelEditor()
 		{
-			UltraWinEditors.UltraDateTimeEditor picker = this.labelEditor as UltraWinEditors.UltraDateTimeEditor;
 			if (this.labelEditor is ComboBox)
 				((ComboBox)this.labelEditor).DroppedDown = true;
-			else if (picker != null && picker.DropDown())
-				typeof(DateTimePicker).GetMethod("DropDownButtonClicked", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic)?.Invoke(picker, null);
+			else if (this.labelEditor is UltraWinEditors.UltraDateTimeEditor)
+				((UltraWinEditors.UltraDateTimeEditor)this.labelEditor).DropDown();
 		}
 
 		/// <summary>Draws a colour of the colour editor's list: its swatch and its name.</summary>
