@@ -647,8 +647,8 @@ Public Class CalendarInfoDialog
 #Region "Modify the work week selection in Calendar Info"
 
     Private Sub ShowPageSetupDialog(ByVal printStyle As SchedulePrintStyle)
-        ' The print style is set on the document before the setup dialog is built for that style.
-        Me.ultraSchedulePrintDocument1.PrintStyle = printStyle
+        ' The style's saved settings (the print style with them) are loaded on the document before the setup dialog is built for that style.
+        Utilities.LoadSavedPrintStyleSettings(Me.ultraSchedulePrintDocument1, printStyle)
         Dim pageSetupDialog As New UltraPageSetup(Me.ultraSchedulePrintDocument1, printStyle)
 
         ' Initialize the two variables to keep track of which operation was requested by
@@ -660,7 +660,10 @@ Public Class CalendarInfoDialog
         ' clicked the print or preview button when the Page Setup Dialog was shown.
         AddHandler pageSetupDialog.PrintDialogRequested, New EventHandler(AddressOf OnPrintDialogRequested)
         AddHandler pageSetupDialog.PrintPreviewRequested, New EventHandler(AddressOf OnPrintPreviewRequested)
-        pageSetupDialog.ShowDialog(Me)
+        ' OK, Print and Print Preview close the dialog with OK: the style's settings are saved.
+        If pageSetupDialog.ShowDialog(Me) = DialogResult.OK Then
+            Utilities.SavePrintStyleSettings(Me.ultraSchedulePrintDocument1, printStyle)
+        End If
         RemoveHandler pageSetupDialog.PrintDialogRequested, New EventHandler(AddressOf OnPrintDialogRequested)
         RemoveHandler pageSetupDialog.PrintPreviewRequested, New EventHandler(AddressOf OnPrintPreviewRequested)
 

@@ -11,7 +11,7 @@ namespace DataBinding.Tests
     // Issue 134, item 1: with the appointments sorted by a header click, a clicked row stays the grid's current row and selects its appointment, and a selected appointment makes its own row current.
     public class Issue134SortedPositionTests
     {
-        private static void Press(Control control, Rectangle rect)
+        internal static void Press(Control control, Rectangle rect)
         {
             typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(control, new object[] { new MouseEventArgs(MouseButtons.Left, 1, rect.X + 5, rect.Y + 5, 0) });
             typeof(Control).GetMethod("OnMouseUp", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(control, new object[] { new MouseEventArgs(MouseButtons.Left, 1, rect.X + 5, rect.Y + 5, 0) });

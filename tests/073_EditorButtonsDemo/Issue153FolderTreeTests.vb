@@ -23,7 +23,7 @@ Public Class Issue153FolderTreeTests
         dialog.Close()
     End Sub
 
-    Private Shared Function FocusedIn(parent As Control) As Control
+    Friend Shared Function FocusedIn(parent As Control) As Control
         For Each child As Control In parent.Controls
             Dim found = If(child.Focused, child, FocusedIn(child))
             If found IsNot Nothing Then Return found

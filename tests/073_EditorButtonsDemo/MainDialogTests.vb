@@ -19,7 +19,7 @@ Public Class MainDialogTests
         dialog.Close()
     End Sub
 
-    Private Shared Sub Raise(control As Control, method As String, e As EventArgs)
+    Friend Shared Sub Raise(control As Control, method As String, e As EventArgs)
         GetType(Control).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})
     End Sub
 

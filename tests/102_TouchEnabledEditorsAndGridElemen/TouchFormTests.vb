@@ -113,7 +113,8 @@ Public Class TouchFormTests
     Public Sub AddButtons_TakeTheirOwnRoomBesideTheNumericEditorsTextAndSpinButtons()
         Using form As New TouchForm()
             form.Show()
-            ' The numeric editor shows its spin buttons once "Add spin buttons" is ticked.
+            ' The numeric editor shows its spin buttons Always once "Add spin buttons" is pressed twice (once: OnMouseEnter).
+            Toggle(form, "ultraCheckEditor_AddSpinButton")
             Toggle(form, "ultraCheckEditor_AddSpinButton")
             Toggle(form, "ultraCheckEditor_AddButtonRightLeft")
             Dim numeric = Find(Of UltraNumericEditor)(form, "ultraNumericEditor")
@@ -132,6 +133,9 @@ Public Class TouchFormTests
         Using form As New TouchForm()
             form.Show()
             Toggle(form, "ultraCheckEditor_AddSpinButton")
+            ' The first press gives OnMouseEnter (spins under the pointer only): Always shows them here.
+            Find(Of UltraDateTimeEditor)(form, "ultraDateTimeEditor").SpinButtonDisplayStyle = Infragistics.Win.ButtonDisplayStyle.Always
+            Find(Of UltraCurrencyEditor)(form, "ultraCurrencyEditor").SpinButtonDisplayStyle = Infragistics.Win.ButtonDisplayStyle.Always
             Toggle(form, "ultraCheckEditor_AddButtonRightLeft")
             For Each withTouch In {True, False}
                 If Not withTouch Then Find(Of UltraButton)(form, "btnEnableTouch").PerformClick()

@@ -9,7 +9,7 @@ Imports Xunit
 
 Public Class Issue152DateTimeColumnTests
 
-    Private Shared Sub Raise(target As Control, onMethod As String, args As EventArgs)
+    Friend Shared Sub Raise(target As Control, onMethod As String, args As EventArgs)
         GetType(Control).GetMethod(onMethod, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {args})
     End Sub
 

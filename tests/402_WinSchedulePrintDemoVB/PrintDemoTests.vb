@@ -24,7 +24,7 @@ Public Class PrintDemoTests
     End Function
 
     ' Clicks the tool of the form's toolbars manager (its ToolClick handler).
-    Private Shared Sub ClickTool(form As Form, key As String, Optional checked As Boolean? = Nothing)
+    Friend Shared Sub ClickTool(form As Form, key As String, Optional checked As Boolean? = Nothing)
         Dim manager = Member(Of UltraToolbarsManager)(form, "tbMain")
         Dim tool = manager.Tools(key)
         If checked.HasValue Then DirectCast(tool, StateButtonTool).Checked = checked.Value

@@ -26,7 +26,7 @@ namespace Infragistics.Win.Printing
 
 		/// <summary>
 		/// Prints the pages to images, as a preview does (no printer is needed): BeginPrint, then PrintPage on a white A4 page
-		/// (hundredths of an inch, one-inch margins; on its side where DefaultPageSettings.Landscape) while pages follow, then EndPrint.
+		/// (hundredths of an inch, DefaultPageSettings' margins; on its side where DefaultPageSettings.Landscape) while pages follow, then EndPrint.
 		/// With PrintRange SomePages only the pages FromPage to ToPage are kept.
 		/// </summary>
 		internal List<Image> PrintToImages()
@@ -37,7 +37,8 @@ namespace Infragistics.Win.Printing
 			if (args.Cancel)
 				return pages;
 			Rectangle pageBounds = this.Landscape ? new Rectangle(0, 0, 1169, 827) : new Rectangle(0, 0, 827, 1169);
-			Rectangle marginBounds = new Rectangle(100, 100, pageBounds.Width - 200, pageBounds.Height - 200);
+			System.Drawing.Printing.Margins margins = this.PageMargins;
+			Rectangle marginBounds = new Rectangle(margins.Left, margins.Top, pageBounds.Width - margins.Left - margins.Right, pageBounds.Height - margins.Top - margins.Bottom);
 			bool someOnly = this.PrinterSettings.PrintRange == PrintRange.SomePages;
 			bool more = true;
 			for (int number = 1; more && !(someOnly && number > this.PrinterSettings.ToPage); number++)
@@ -60,19 +61,28 @@ namespace Infragistics.Win.Printing
 		}
 
 		/// <summary>DefaultPageSettings.Landscape; Mono's getter throws where no printer is installed, so there the value its setter kept is read.</summary>
-		private bool Landscape
+		internal bool Landscape
 		{
-			get
+			get { return this.PageSetting(settings => settings.Landscape, "landscape", false); }
+		}
+
+		/// <summary>DefaultPageSettings.Margins (read as Landscape is).</summary>
+		internal System.Drawing.Printing.Margins PageMargins
+		{
+			get { return this.PageSetting(settings => settings.Margins, "margins", new System.Drawing.Printing.Margins()); }
+		}
+
+		private T PageSetting<T>(System.Func<PageSettings, T> get, string field, T otherwise)
+		{
+			try
 			{
-				try
-				{
-					return this.DefaultPageSettings.Landscape;
-				}
-				catch (InvalidPrinterException)
-				{
-					System.Reflection.FieldInfo kept = typeof(PageSettings).GetField("landscape", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
-					return kept != null && true.Equals(kept.GetValue(this.DefaultPageSettings));
-				}
+				return get(this.DefaultPageSettings);
+			}
+			catch (InvalidPrinterException)
+			{
+				System.Reflection.FieldInfo kept = typeof(PageSettings).GetField(field, System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
+				object value = kept == null ? null : kept.GetValue(this.DefaultPageSettings);
+				return value is T ? (T)value : otherwise;
 			}
 		}
 	}

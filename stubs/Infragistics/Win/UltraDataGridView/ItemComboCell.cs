@@ -19,12 +19,17 @@ namespace Infragistics.Win.UltraDataGridView
 			ComboBox combo = (ComboBox)this.DataGridView.EditingControl;
 			combo.DropDownStyle = ComboBoxStyle.DropDownList;
 			combo.Items.Clear();
+			// The list is as wide as its longest item (a time zone's name is wider than its cell).
+			combo.DropDownWidth = this.OwningColumn.Width;
 			for (int i = 0; this.List != null && i < this.List.ItemCount; i++)
+			{
 				combo.Items.Add(this.List.GetText(i));
+				combo.DropDownWidth = Math.Max(combo.DropDownWidth, TextRenderer.MeasureText(this.List.GetText(i), dataGridViewCellStyle.Font).Width + SystemInformation.VerticalScrollBarWidth + 4);
+			}
 			combo.SelectedItem = initialFormattedValue;
 		}
 
-		private static Rectangle ButtonBounds(Rectangle cell)
+		internal static Rectangle ButtonBounds(Rectangle cell)
 		{
 			int width = SystemInformation.VerticalScrollBarWidth;
 			return new Rectangle(cell.Right - width - 1, cell.Y + 1, width, cell.Height - 3);

@@ -6,6 +6,8 @@ namespace Infragistics.Win.UltraWinEditors
 		public UIElementButtonStyle ButtonStyle { get; set; }
 		public Appearance Appearance { get; set; }
 		public int Width { get; set; }
+		/// <summary>The caption the button shows (a drop-down button with none shows an arrow).</summary>
+		public string Text { get; set; }
 		public EditorButton()
 		{
 		}

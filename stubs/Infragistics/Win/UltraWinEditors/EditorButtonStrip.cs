@@ -218,8 +218,8 @@ namespace Infragistics.Win.UltraWinEditors
 			EditorButton push = button as EditorButton;
 			if (state == null && push == null)
 				return 0;
-			// A drop-down button with no key of its own shows the drop-down arrow.
-			Button control = Make(state != null ? Check(state) : !string.IsNullOrEmpty(push.Key) ? push.Key : push is DropDownEditorButton ? "▼" : string.Empty, null);
+			// A button shows its Text; a drop-down button with none the drop-down arrow, another its key.
+			Button control = Make(state != null ? Check(state) : !string.IsNullOrEmpty(push.Text) ? push.Text : push is DropDownEditorButton ? "▼" : push.Key ?? string.Empty, null);
 			control.Click += (sender, e) =>
 			{
 				push.PerformClick();
@@ -264,13 +264,23 @@ namespace Infragistics.Win.UltraWinEditors
 			return control;
 		}
 
-		/// <summary>A button that draws its text centred over its whole face, so the text shows in an editor only a line high.</summary>
+		/// <summary>
+		/// A button that draws its text centred over its whole face, so the text shows in an editor only a line high. Part of its
+		/// editor, it never takes the focus: a press leaves the keyboard in the editor (focusing the editor first where it lacks it).
+		/// </summary>
 		private sealed class StripButton : Button
 		{
 			private bool pressed;
 
+			/// <summary>A press (which selects the control it falls on) leaves the focus where it is.</summary>
+			protected override void Select(bool directed, bool forward)
+			{
+			}
+
 			protected override void OnMouseDown(MouseEventArgs e)
 			{
+				if (this.Parent != null && !this.Parent.ContainsFocus)
+					this.Parent.Focus();
 				this.pressed = true;
 				this.Invalidate();
 				base.OnMouseDown(e);

@@ -51,6 +51,29 @@ namespace Infragistics.Win.UltraWinEditors
 			EditorButtonStrip.Relay(owner);
 		}
 
+		/// <summary>Whether an owner's spin buttons show: Always, OnMouseEnter while the pointer is over the owner, Never not.</summary>
+		internal static bool Wanted(Control owner, Infragistics.Win.ButtonDisplayStyle style)
+		{
+			return style == Infragistics.Win.ButtonDisplayStyle.Always || (style == Infragistics.Win.ButtonDisplayStyle.OnMouseEnter
+				&& owner.IsHandleCreated && owner.ClientRectangle.Contains(owner.PointToClient(Control.MousePosition)));
+		}
+
+		/// <summary>With OnMouseEnter the owner's spin buttons come as the pointer enters it and go as it leaves it (or a button on it): show is called where that changes.</summary>
+		internal static void FollowPointer(Control owner, Func<Infragistics.Win.ButtonDisplayStyle> style, Action show)
+		{
+			EventHandler moved = (sender, e) =>
+			{
+				bool shown = false;
+				foreach (Control child in owner.Controls)
+					shown |= child is SpinButtonsStrip;
+				if (style() == Infragistics.Win.ButtonDisplayStyle.OnMouseEnter && shown != Wanted(owner, style()))
+					show();
+			};
+			owner.MouseEnter += moved;
+			owner.MouseLeave += moved;
+			owner.ControlAdded += (sender, e) => e.Control.MouseLeave += moved;
+		}
+
 		private const System.Reflection.BindingFlags Inner = System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic;
 		private static readonly System.Runtime.CompilerServices.ConditionalWeakTable<Control, object> NaturalMargin = new System.Runtime.CompilerServices.ConditionalWeakTable<Control, object>();
 		private static readonly System.Runtime.CompilerServices.ConditionalWeakTable<Control, object> NaturalRightMargin = new System.Runtime.CompilerServices.ConditionalWeakTable<Control, object>();

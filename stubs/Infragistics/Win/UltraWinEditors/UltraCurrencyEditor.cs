@@ -28,7 +28,7 @@ namespace Infragistics.Win.UltraWinEditors
 		private ButtonDisplayStyle spinButtonDisplayStyle = ButtonDisplayStyle.Never;
 		private ButtonAlignment spinButtonAlignment = ButtonAlignment.Right;
 
-		/// <summary>Whether the spin buttons show (Always and OnMouseEnter show them, Never not).</summary>
+		/// <summary>Whether the spin buttons show: Always, OnMouseEnter while the pointer is over the editor, Never not.</summary>
 		public ButtonDisplayStyle SpinButtonDisplayStyle
 		{
 			get { return this.spinButtonDisplayStyle; }
@@ -44,7 +44,7 @@ namespace Infragistics.Win.UltraWinEditors
 
 		private void ShowSpinButtons()
 		{
-			SpinButtonsStrip.Show(this, this.spinButtonDisplayStyle != ButtonDisplayStyle.Never, this.spinButtonAlignment == ButtonAlignment.Left, this.Spin);
+			SpinButtonsStrip.Show(this, SpinButtonsStrip.Wanted(this, this.spinButtonDisplayStyle), this.spinButtonAlignment == ButtonAlignment.Left, this.Spin);
 		}
 
 		public bool SpinWrap { get; set; }
@@ -245,6 +245,7 @@ namespace Infragistics.Win.UltraWinEditors
 		public UltraCurrencyEditor()
 		{
 			this.OwnButtons();
+			SpinButtonsStrip.FollowPointer(this, () => this.spinButtonDisplayStyle, this.ShowSpinButtons);
 		}
 	}
 }

@@ -177,9 +177,10 @@ namespace Infragistics.Win.UltraWinEditors
 		/// <summary>Spin buttons on the left take their width from the face, like left editor buttons.</summary>
 		private void ShowSpinButtons()
 		{
-			this.spinLeft = this.spinButtonDisplayStyle != ButtonDisplayStyle.Never && this.spinButtonAlignment == ButtonAlignment.Left ? 16 : 0;
+			bool shown = SpinButtonsStrip.Wanted(this, this.spinButtonDisplayStyle);
+			this.spinLeft = shown && this.spinButtonAlignment == ButtonAlignment.Left ? 16 : 0;
 			this.Invalidate();
-			SpinButtonsStrip.Show(this, this.spinButtonDisplayStyle != ButtonDisplayStyle.Never, this.spinButtonAlignment == ButtonAlignment.Left, this.Spin, SystemInformation.VerticalScrollBarWidth + 2);
+			SpinButtonsStrip.Show(this, shown, this.spinButtonAlignment == ButtonAlignment.Left, this.Spin, SystemInformation.VerticalScrollBarWidth + 2);
 		}
 
 		/// <summary>One spin step (direction +1 or -1) by SpinIncrement (a day while unset); past MaxDate it goes on from MinDate with SpinWrap, else stops there, and the same below MinDate.</summary>
@@ -292,6 +293,7 @@ namespace Infragistics.Win.UltraWinEditors
 			this.ButtonsLeft.Owner = this;
 			this.ButtonsRight.Owner = this;
 			ShowCalendarDays(this);
+			SpinButtonsStrip.FollowPointer(this, () => this.spinButtonDisplayStyle, this.ShowSpinButtons);
 		}
 
 		/// <summary>

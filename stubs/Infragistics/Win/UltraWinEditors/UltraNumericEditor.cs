@@ -57,6 +57,8 @@ namespace Infragistics.Win.UltraWinEditors
 			this.Minimum = decimal.MinValue;
 			this.Maximum = decimal.MaxValue;
 			this.SpinButtonDisplayStyle = ButtonDisplayStyle.Never;
+			this.pointerWatch.Tick += this.ShowSpinButtons;
+			this.Disposed += (sender, e) => this.pointerWatch.Dispose();
 		}
 
 		/// <summary>The lowest value the spin buttons reach; setting it leaves Value as it is. A Double editor gives it as a double.</summary>
@@ -243,18 +245,38 @@ namespace Infragistics.Win.UltraWinEditors
 		public char PromptChar { get; set; }
 		private ButtonDisplayStyle spinButtonDisplayStyle = ButtonDisplayStyle.Never;
 
-		/// <summary>Whether the up-down's arrows show (Always and OnMouseEnter show them, Never not): hidden, the text takes their room.</summary>
+		/// <summary>Whether the up-down's arrows show (Always, OnMouseEnter while the pointer is over the editor, Never not): hidden, the text takes their room.</summary>
 		public ButtonDisplayStyle SpinButtonDisplayStyle
 		{
 			get { return this.spinButtonDisplayStyle; }
 			set
 			{
 				this.spinButtonDisplayStyle = value;
-				// Mono's up-down docks its arrows (a control of its own kind) at a side and its text box to fill the rest.
-				foreach (Control child in this.Controls)
-					if (!(child is TextBoxBase) && child.GetType().DeclaringType == typeof(UpDownBase))
-						child.Visible = value != ButtonDisplayStyle.Never;
+				this.ShowSpinButtons(this, EventArgs.Empty);
 			}
+		}
+
+		/// <summary>
+		/// Shows or hides the arrows as the style says; with OnMouseEnter as the pointer enters a part of the editor, and while they
+		/// show, until it is seen outside the editor (Mono's arrows raise no MouseLeave).
+		/// </summary>
+		private void ShowSpinButtons(object sender, EventArgs e)
+		{
+			bool shown = this.spinButtonDisplayStyle == ButtonDisplayStyle.Always || (this.spinButtonDisplayStyle == ButtonDisplayStyle.OnMouseEnter
+				&& this.IsHandleCreated && this.ClientRectangle.Contains(this.PointToClient(Control.MousePosition)));
+			this.pointerWatch.Enabled = shown && this.spinButtonDisplayStyle == ButtonDisplayStyle.OnMouseEnter;
+			// Mono's up-down docks its arrows (a control of its own kind) at a side and its text box to fill the rest.
+			foreach (Control child in this.Controls)
+				if (!(child is TextBoxBase) && child.GetType().DeclaringType == typeof(UpDownBase))
+					child.Visible = shown;
+		}
+
+		private readonly Timer pointerWatch = new Timer { Interval = 100 };
+
+		protected override void OnControlAdded(ControlEventArgs e)
+		{
+			base.OnControlAdded(e);
+			e.Control.MouseEnter += this.ShowSpinButtons;
 		}
 		/// <summary>The edge the up-down arrows show on.</summary>
 		public ButtonAlignment SpinButtonAlignment

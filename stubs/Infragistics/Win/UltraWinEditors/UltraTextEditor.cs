@@ -140,6 +140,12 @@ namespace Infragistics.Win.UltraWinEditors
 			this.ButtonsRight.Owner = this;
 		}
 
+		/// <summary>Alt+Down (the drop-down key) reaches the editor's KeyDown rather than moving the focus.</summary>
+		protected override bool IsInputKey(Keys keyData)
+		{
+			return keyData == (Keys.Alt | Keys.Down) || base.IsInputKey(keyData);
+		}
+
 		/// <summary>The editor buttons show on the control once it is made.</summary>
 		protected override void OnHandleCreated(EventArgs e)
 		{

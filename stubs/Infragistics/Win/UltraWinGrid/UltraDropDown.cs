@@ -172,8 +172,8 @@ namespace Infragistics.Win.UltraWinGrid
 
 		/// <summary>
 		/// A grid of the rows as a cell's list shows them: bound to the drop-down's list, with its layout (the override's settings, such as
-		/// header clicks that sort, row filtering and column sizing; AutoFitStyle; band 0's columns: hidden, width, caption, position, format),
-		/// an unbound column holding the drop-down rows' values.
+		/// header clicks that sort, row filtering and column sizing; AutoFitStyle; band 0's columns: hidden, width, caption, position, format, and its sort,
+		/// which a header click in the list changes), an unbound column holding the drop-down rows' values.
 		/// </summary>
 		private UltraGrid NewShownList()
 		{
@@ -195,6 +195,16 @@ namespace Infragistics.Win.UltraWinGrid
 					shown.Header.VisiblePosition = column.Header.VisiblePosition;
 					shown.Format = column.Format;
 				}
+				// The list shows the drop-down's own sort (a header click in an earlier list made it).
+				foreach (UltraGridColumn sorted in this.displayLayout.Bands[0].SortedColumns)
+					band.SortedColumns.Add(sorted.Key, sorted.SortIndicator == SortIndicator.Descending);
+			};
+			grid.AfterSortChange += (sender, e) =>
+			{
+				SortedColumnsCollection own = this.displayLayout.Bands[0].SortedColumns;
+				own.Clear();
+				foreach (UltraGridColumn sorted in grid.DisplayLayout.Bands[0].SortedColumns)
+					own.Add(sorted.Key, sorted.SortIndicator == SortIndicator.Descending);
 			};
 			grid.InitializeRow += (sender, e) =>
 			{

@@ -2,6 +2,8 @@
 // else the layout's AllowColSwapping is WithinBand or WithinGroup, each column header shows a swap button at its right end (left of
 // its pin, filter or summary button). A press on it drops down a list of the other shown columns the column may trade places with:
 // those of its band, under WithinGroup those of its group. A pick swaps the two columns' places (visible position and fixed state).
+// Where the header's FixedHeaderIndicator is InSwapDropDown, it shows the button too, and the list starts with Fix Header (or Unfix
+// Header while the column is fixed), which fixes or frees the column.
 using System.Drawing;
 using System.Linq;
 using System.Windows.Forms;
@@ -18,11 +20,17 @@ namespace Infragistics.Win.UltraWinGrid
 			return band.Override.AllowColSwapping != AllowColSwapping.Default ? band.Override.AllowColSwapping : this.displayLayout.Override.AllowColSwapping;
 		}
 
-		/// <summary>The header's swap button, left of its pin, filter or summary button, or null where its band's columns aren't swapped.</summary>
+		/// <summary>True where the band's columns may trade places (WithinBand or WithinGroup).</summary>
+		private bool SwapsColumns(UltraGridBand band)
+		{
+			AllowColSwapping swapping = this.ColSwappingOf(band);
+			return swapping == AllowColSwapping.WithinBand || swapping == AllowColSwapping.WithinGroup;
+		}
+
+		/// <summary>The header's swap button, left of its pin, filter or summary button, or null where its band's columns aren't swapped and it offers no Fix Header.</summary>
 		private Rectangle? SwapButtonRect(UltraGridColumn column, Rectangle header)
 		{
-			AllowColSwapping swapping = this.ColSwappingOf(column.Band);
-			if (swapping != AllowColSwapping.WithinBand && swapping != AllowColSwapping.WithinGroup)
+			if (!this.SwapsColumns(column.Band) && this.FixedHeaderIndicatorOf(column) != FixedHeaderIndicator.InSwapDropDown)
 				return null;
 			Rectangle? before = this.PinButtonRect(column, header) ?? this.FilterButtonRect(column, header);
 			int right = before.HasValue ? before.Value.Left - 2 : header.Right - (this.AllowsRowSummaries(column) ? this.LineHeight : 0);
@@ -47,11 +55,13 @@ namespace Infragistics.Win.UltraWinGrid
 			if (!button.HasValue || !button.Value.Contains(point))
 				return false;
 			UltraGridColumn column = header.Column;
-			bool withinGroup = this.ColSwappingOf(column.Band) == AllowColSwapping.WithinGroup;
+			bool swaps = this.SwapsColumns(column.Band), withinGroup = this.ColSwappingOf(column.Band) == AllowColSwapping.WithinGroup;
 			if (this.colSwapDropDown != null)
 				this.colSwapDropDown.Dispose();
 			ContextMenuStrip menu = this.colSwapDropDown = new ContextMenuStrip();
-			foreach (UltraGridColumn other in column.Band.Columns.Where(c => c != column && !c.Hidden && !this.HiddenByCollapsedGroup(c) && (!withinGroup || GroupOf(c) == GroupOf(column))).OrderBy(GroupOrder).ThenBy(c => c.Header.VisiblePosition))
+			if (this.FixedHeaderIndicatorOf(column) == FixedHeaderIndicator.InSwapDropDown)
+				menu.Items.Add(header.Fixed ? "Unfix Header" : "Fix Header", null, (s, e) => header.Fixed = !header.Fixed);
+			foreach (UltraGridColumn other in column.Band.Columns.Where(c => swaps && c != column && !c.Hidden && !this.HiddenByCollapsedGroup(c) && (!withinGroup || GroupOf(c) == GroupOf(column))).OrderBy(GroupOrder).ThenBy(c => c.Header.VisiblePosition))
 			{
 				UltraGridColumn target = other;
 				menu.Items.Add(other.Header.Caption, null, (s, e) => this.SwapColumns(column, target));

@@ -2,7 +2,7 @@
 // UltraGrid.cs). Where the layout uses fixed headers, a fixed column's header takes the fixed header appearance and its cells the
 // fixed cell appearance, with a line in FixedCellSeparatorColor right of the last fixed column; where the band's, else the layout's
 // FixedHeaderIndicator is Default or Button, each header shows a pin button at its right end (left of its filter or summary button)
-// that fixes or frees the column.
+// that fixes or frees the column; where it is InSwapDropDown, the header's swap drop-down offers that (UltraGrid.ColumnSwapping.cs).
 using System.Drawing;
 using System.Windows.Forms;
 
@@ -33,11 +33,19 @@ namespace Infragistics.Win.UltraWinGrid
 			return Color.Empty;
 		}
 
+		/// <summary>How the column's header shows that it can be fixed: the band's, else the layout's FixedHeaderIndicator; None without fixed headers.</summary>
+		private FixedHeaderIndicator FixedHeaderIndicatorOf(UltraGridColumn column)
+		{
+			if (!this.displayLayout.UseFixedHeaders)
+				return FixedHeaderIndicator.None;
+			return column.Band.Override.FixedHeaderIndicator != FixedHeaderIndicator.Default ? column.Band.Override.FixedHeaderIndicator : this.displayLayout.Override.FixedHeaderIndicator;
+		}
+
 		/// <summary>The header's pin button at its right end (left of its filter or summary button), or null where the headers show none.</summary>
 		private Rectangle? PinButtonRect(UltraGridColumn column, Rectangle header)
 		{
-			FixedHeaderIndicator indicator = column.Band.Override.FixedHeaderIndicator != FixedHeaderIndicator.Default ? column.Band.Override.FixedHeaderIndicator : this.displayLayout.Override.FixedHeaderIndicator;
-			if (!this.displayLayout.UseFixedHeaders || (indicator != FixedHeaderIndicator.Default && indicator != FixedHeaderIndicator.Button))
+			FixedHeaderIndicator indicator = this.FixedHeaderIndicatorOf(column);
+			if (indicator != FixedHeaderIndicator.Default && indicator != FixedHeaderIndicator.Button)
 				return null;
 			// Left of the filter button, else of the summary button.
 			Rectangle? filterButton = this.FilterButtonRect(column, header);

@@ -183,7 +183,7 @@ namespace Infragistics.Win.UltraWinGrid
 				else if (this.FilterButtonRect(header.Column, bounds.Value).HasValue && this.FilterButtonRect(header.Column, bounds.Value).Value.Contains(point))
 					this.ShowFilterDropDown(header.Column, bounds.Value);
 				else if (this.GetHeaderClickAction(header.Band) == HeaderClickAction.SortSingle || this.GetHeaderClickAction(header.Band) == HeaderClickAction.SortMulti || this.SortsExternally(header.Band))
-					this.SortByHeader(header.Column, (Control.ModifierKeys & Keys.Control) != 0);
+					this.SortByHeader(header.Column, (Control.ModifierKeys & (Keys.Control | Keys.Shift)) != 0);
 				else
 					this.SelectColumnByClick(header, Control.ModifierKeys);
 				this.Invalidate();
@@ -3011,7 +3011,7 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
-		/// <summary>A header click that sorts (after BeforeSortChange, which can cancel): the column's direction toggles, starting in the initial sort direction (ascending by default); single sorting, or multi sorting without Ctrl, drops the other sorted columns (group-by columns stay); then AfterSortChange.</summary>
+		/// <summary>A header click that sorts (after BeforeSortChange, which can cancel): the column's direction toggles, starting in the initial sort direction (ascending by default); single sorting, or multi sorting without Shift or Ctrl, drops the other sorted columns (group-by columns stay); then AfterSortChange.</summary>
 		private void SortByHeader(UltraGridColumn column, bool addToSort)
 		{
 			BeforeSortChangeEventArgs before = new BeforeSortChangeEventArgs();

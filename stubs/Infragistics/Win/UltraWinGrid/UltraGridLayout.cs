@@ -262,7 +262,7 @@ namespace Infragistics.Win.UltraWinGrid
 			return DrawUtility.CalculateBorderWidths(borderStyle).Left;
 		}
 
-		/// <summary>Writes the layout's settings to the stream as XML: the auto-fit style, the row connector style, the override's cell padding, cell spacing, row sizing, cell click action and row and header appearances, the add-new box's state and appearance and, per band, its add button caption and each column's width (-1 while unset), hidden state and position and the band's column filters.</summary>
+		/// <summary>Writes the layout's settings to the stream as XML: the auto-fit style, the row connector style, the override's cell padding, cell spacing, row sizing, cell click action and row and header appearances, the add-new box's state and appearance and, per band, its add button caption and each column's width (-1 while unset), hidden state and position, the band's column filters, its sorted and group-by columns and its summaries.</summary>
 		public void Save(System.IO.Stream stream)
 		{
 			System.Xml.Linq.XElement root = new System.Xml.Linq.XElement("Layout", new System.Xml.Linq.XAttribute("AutoFitStyle", this.AutoFitStyle),
@@ -279,6 +279,7 @@ namespace Infragistics.Win.UltraWinGrid
 						new System.Xml.Linq.XAttribute("Width", column.WidthSet ? column.Width : -1), new System.Xml.Linq.XAttribute("Hidden", column.Hidden),
 						new System.Xml.Linq.XAttribute("VisiblePosition", column.Header.VisiblePosition)));
 				SaveColumnFilters(band, bandElement);
+				SaveSortsAndSummaries(band, bandElement);
 				root.Add(bandElement);
 			}
 			new System.Xml.Linq.XDocument(root).Save(stream);
@@ -308,10 +309,16 @@ namespace Infragistics.Win.UltraWinGrid
 			this.Load(stream);
 		}
 
-		/// <summary>Reads what Save wrote and applies it to the bands and columns of the same keys.</summary>
+		/// <summary>Reads one layout that Save wrote, from the stream's position to its end, and applies it to the bands and columns of the same keys.</summary>
 		public void Load(System.IO.Stream stream)
 		{
-			System.Xml.Linq.XElement root = System.Xml.Linq.XDocument.Load(stream).Root;
+			// The stream may hold more after this layout (another save, or bytes of a longer one): only this layout, up to its closing tag, is read.
+			byte[] end = System.Text.Encoding.UTF8.GetBytes("</Layout>");
+			System.IO.MemoryStream saved = new System.IO.MemoryStream();
+			for (int matched = 0, b; matched < end.Length && (b = stream.ReadByte()) >= 0; matched = b == end[matched] ? matched + 1 : b == end[0] ? 1 : 0)
+				saved.WriteByte((byte)b);
+			saved.Position = 0;
+			System.Xml.Linq.XElement root = System.Xml.Linq.XDocument.Load(saved).Root;
 			this.AutoFitStyle = (AutoFitStyle)Enum.Parse(typeof(AutoFitStyle), (string)root.Attribute("AutoFitStyle"));
 			// The general settings (a layout saved without them keeps its own).
 			if (root.Attribute("RowConnectorStyle") != null)
@@ -340,6 +347,7 @@ namespace Infragistics.Win.UltraWinGrid
 						band.CardSettings.Style = (CardStyle)Enum.Parse(typeof(CardStyle), (string)bandElement.Attribute("CardStyle"));
 					}
 					LoadColumnFilters(band, bandElement);
+					LoadSortsAndSummaries(band, bandElement);
 					if (bandElement.Attribute("AddButtonCaption") != null)
 						band.AddButtonCaption = (string)bandElement.Attribute("AddButtonCaption") == string.Empty ? null : (string)bandElement.Attribute("AddButtonCaption");
 					foreach (System.Xml.Linq.XElement columnElement in bandElement.Elements("Column"))
@@ -411,6 +419,47 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
+		/// <summary>Writes the band's sorted columns in their order (key, direction, grouping) and its summaries (key, type, source and position columns, position, formula and display format).</summary>
+		private static void SaveSortsAndSummaries(UltraGridBand band, System.Xml.Linq.XElement bandElement)
+		{
+			System.Xml.Linq.XElement sorted = new System.Xml.Linq.XElement("SortedColumns");
+			foreach (UltraGridColumn column in band.SortedColumns)
+				sorted.Add(new System.Xml.Linq.XElement("SortedColumn", new System.Xml.Linq.XAttribute("Key", column.Key),
+					new System.Xml.Linq.XAttribute("Descending", column.SortIndicator == SortIndicator.Descending), new System.Xml.Linq.XAttribute("GroupBy", column.IsGroupByColumn)));
+			System.Xml.Linq.XElement summaries = new System.Xml.Linq.XElement("Summaries");
+			foreach (SummarySettings summary in band.Summaries)
+				summaries.Add(new System.Xml.Linq.XElement("Summary", summary.Key == null ? null : new System.Xml.Linq.XAttribute("Key", summary.Key), new System.Xml.Linq.XAttribute("SummaryType", summary.SummaryType),
+					summary.SourceColumn == null ? null : new System.Xml.Linq.XAttribute("SourceColumn", summary.SourceColumn.Key), new System.Xml.Linq.XAttribute("SummaryPosition", summary.SummaryPosition),
+					summary.SummaryPositionColumn == null ? null : new System.Xml.Linq.XAttribute("SummaryPositionColumn", summary.SummaryPositionColumn.Key),
+					summary.Formula == null ? null : new System.Xml.Linq.XAttribute("Formula", summary.Formula), summary.DisplayFormat == null ? null : new System.Xml.Linq.XAttribute("DisplayFormat", summary.DisplayFormat)));
+			bandElement.Add(sorted, summaries);
+		}
+
+		/// <summary>Replaces the band's sorted columns and summaries with the saved ones (a layout saved without them keeps the band's).</summary>
+		private static void LoadSortsAndSummaries(UltraGridBand band, System.Xml.Linq.XElement bandElement)
+		{
+			if (bandElement.Element("SortedColumns") == null)
+				return;
+			band.SortedColumns.Clear();
+			foreach (System.Xml.Linq.XElement sorted in bandElement.Element("SortedColumns").Elements("SortedColumn"))
+				if (band.Columns.Exists((string)sorted.Attribute("Key")))
+					band.SortedColumns.Add((string)sorted.Attribute("Key"), (bool)sorted.Attribute("Descending"), (bool)sorted.Attribute("GroupBy"));
+			band.Summaries.Clear();
+			foreach (System.Xml.Linq.XElement saved in bandElement.Element("Summaries").Elements("Summary"))
+			{
+				string source = (string)saved.Attribute("SourceColumn"), position = (string)saved.Attribute("SummaryPositionColumn");
+				if (source != null && !band.Columns.Exists(source) || position != null && !band.Columns.Exists(position))
+					continue;
+				SummarySettings summary = band.Summaries.Add((SummaryType)Enum.Parse(typeof(SummaryType), (string)saved.Attribute("SummaryType")), source == null ? null : band.Columns[source],
+					(SummaryPosition)Enum.Parse(typeof(SummaryPosition), (string)saved.Attribute("SummaryPosition")));
+				summary.Band = band;
+				summary.Key = (string)saved.Attribute("Key");
+				summary.SummaryPositionColumn = position == null ? null : band.Columns[position];
+				summary.Formula = (string)saved.Attribute("Formula");
+				summary.DisplayFormat = (string)saved.Attribute("DisplayFormat");
+			}
+		}
+
 		/// <summary>A shallow copy, except that it has its own copy of the override's settings (so loading it back restores them).</summary>
 		public object Clone()
 		{
@@ -420,7 +469,7 @@ namespace Infragistics.Win.UltraWinGrid
 			// The bands are shared with the copy; their sorted and group-by columns are copied as they are now.
 			clone.sortedColumnsCopy = this.sortedColumnsCopy ?? new System.Collections.Generic.List<System.Collections.Generic.List<System.Tuple<string, bool, bool>>>(
 				System.Linq.Enumerable.Select(System.Linq.Enumerable.Cast<UltraGridBand>(this.bands), b => System.Linq.Enumerable.ToList(System.Linq.Enumerable.Select(b.SortedColumns, c => System.Tuple.Create(c.Key, c.SortIndicator == SortIndicator.Descending, c.IsGroupByColumn)))));
-			// So are their row layout, column filters and columns' captions, set widths, styles and positions, and the add-new box's state.
+			// So are their row layout, column filters and columns' captions, set widths, styles, positions and masks, and the add-new box's state.
 			clone.bandsCopy = this.bandsCopy ?? System.Linq.Enumerable.ToList(System.Linq.Enumerable.Select(System.Linq.Enumerable.Cast<UltraGridBand>(this.bands), CopyBand));
 			clone.addNewBox = new AddNewBox { Layout = clone, Hidden = this.AddNewBox.Hidden };
 			return clone;
@@ -429,13 +478,14 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>For a copy made by Clone, each band's settings (see CopyBand) when it was made.</summary>
 		private System.Collections.Generic.List<System.Xml.Linq.XElement> bandsCopy;
 
-		/// <summary>The band's row layout switch, column filters and each column's caption, width (-1 while unset), style, button display style and visible position.</summary>
+		/// <summary>The band's row layout switch, column filters and each column's caption, width (-1 while unset), style, button display style, visible position and mask.</summary>
 		private static System.Xml.Linq.XElement CopyBand(UltraGridBand band)
 		{
 			System.Xml.Linq.XElement copy = new System.Xml.Linq.XElement("Band", new System.Xml.Linq.XAttribute("UseRowLayout", band.UseRowLayout));
 			foreach (UltraGridColumn column in band.Columns)
 				copy.Add(new System.Xml.Linq.XElement("Column", new System.Xml.Linq.XAttribute("Key", column.Key), column.Header.Caption == null ? null : new System.Xml.Linq.XAttribute("Caption", column.Header.Caption),
-					new System.Xml.Linq.XAttribute("Width", column.WidthSet ? column.Width : -1), new System.Xml.Linq.XAttribute("Style", column.Style), new System.Xml.Linq.XAttribute("ButtonDisplayStyle", column.ButtonDisplayStyle), new System.Xml.Linq.XAttribute("VisiblePosition", column.Header.VisiblePosition)));
+					new System.Xml.Linq.XAttribute("Width", column.WidthSet ? column.Width : -1), new System.Xml.Linq.XAttribute("Style", column.Style), new System.Xml.Linq.XAttribute("ButtonDisplayStyle", column.ButtonDisplayStyle), new System.Xml.Linq.XAttribute("VisiblePosition", column.Header.VisiblePosition),
+					column.MaskInput == null ? null : new System.Xml.Linq.XAttribute("MaskInput", column.MaskInput)));
 			SaveColumnFilters(band, copy);
 			return copy;
 		}
@@ -502,6 +552,7 @@ namespace Infragistics.Win.UltraWinGrid
 						column.Width = (int)saved.Attribute("Width");
 					column.Style = (ColumnStyle)Enum.Parse(typeof(ColumnStyle), (string)saved.Attribute("Style"));
 					column.ButtonDisplayStyle = (ButtonDisplayStyle)Enum.Parse(typeof(ButtonDisplayStyle), (string)saved.Attribute("ButtonDisplayStyle"));
+					column.MaskInput = (string)saved.Attribute("MaskInput");
 					column.Header.SetVisiblePosition((int)saved.Attribute("VisiblePosition"));
 				}
 			}

@@ -52,13 +52,13 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.selected = false;
 		}
 
-		/// <summary>Whether the day is selected: selecting it adds it to its calendar's selected date ranges, which raises the calendar's AfterSelectedDateRangeChange.</summary>
+		/// <summary>Whether the day is selected (its calendar's selected date ranges hold it): selecting it adds it to them, which raises the calendar's AfterSelectedDateRangeChange.</summary>
 		public bool Selected
 		{
-			get { return this.selected; }
+			get { return this.CalendarInfo == null ? this.selected : System.Linq.Enumerable.Any(this.CalendarInfo.SelectedDateRanges, range => range.StartDate <= this.Date && this.Date <= range.EndDate); }
 			set
 			{
-				if (this.selected == value)
+				if (this.Selected == value)
 					return;
 				if (value && this.CalendarInfo != null)
 					this.CalendarInfo.OnBeforeSelectedDateRangeChange();

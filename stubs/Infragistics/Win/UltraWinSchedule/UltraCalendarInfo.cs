@@ -340,14 +340,15 @@ namespace Infragistics.Win.UltraWinSchedule
 			return date.Date.AddDays(-back);
 		}
 
-		/// <summary>Writes the owners and appointments to the stream (as XML).</summary>
+		/// <summary>Writes the owners (with their colour, the working hours' back colour) and appointments (with their description and location) to the stream (as XML).</summary>
 		public void Save(System.IO.Stream stream, CalendarInfoCategories categories)
 		{
 			System.Xml.Linq.XElement root = new System.Xml.Linq.XElement("CalendarInfo");
 			if ((categories & CalendarInfoCategories.Owners) != 0)
 				foreach (Owner owner in this.Owners)
 					if (!owner.IsUnassigned)
-						root.Add(new System.Xml.Linq.XElement("Owner", new System.Xml.Linq.XAttribute("Key", owner.Key), new System.Xml.Linq.XAttribute("Name", owner.Name ?? string.Empty), new System.Xml.Linq.XAttribute("Visible", owner.Visible)));
+						root.Add(new System.Xml.Linq.XElement("Owner", new System.Xml.Linq.XAttribute("Key", owner.Key), new System.Xml.Linq.XAttribute("Name", owner.Name ?? string.Empty), new System.Xml.Linq.XAttribute("Visible", owner.Visible),
+							new System.Xml.Linq.XAttribute("Color", owner.HasWorkingHourTimeSlotAppearance ? System.Drawing.ColorTranslator.ToHtml(owner.WorkingHourTimeSlotAppearance.BackColor) : string.Empty)));
 			if ((categories & CalendarInfoCategories.Appointments) != 0)
 				foreach (Appointment appointment in this.Appointments)
 					root.Add(new System.Xml.Linq.XElement("Appointment",
@@ -355,7 +356,9 @@ namespace Infragistics.Win.UltraWinSchedule
 						new System.Xml.Linq.XAttribute("End", appointment.EndDateTime.ToString("o")),
 						new System.Xml.Linq.XAttribute("AllDay", appointment.AllDayEvent),
 						new System.Xml.Linq.XAttribute("Owner", appointment.OwnerKey ?? string.Empty),
-						new System.Xml.Linq.XAttribute("Subject", appointment.Subject ?? string.Empty)));
+						new System.Xml.Linq.XAttribute("Subject", appointment.Subject ?? string.Empty),
+						new System.Xml.Linq.XAttribute("Description", appointment.Description ?? string.Empty),
+						new System.Xml.Linq.XAttribute("Location", appointment.Location ?? string.Empty)));
 			// The stream may hold more after this (the calendar look): the element is written on one line.
 			byte[] bytes = System.Text.Encoding.UTF8.GetBytes(root.ToString(System.Xml.Linq.SaveOptions.DisableFormatting) + "\n");
 			stream.Write(bytes, 0, bytes.Length);
@@ -371,7 +374,13 @@ namespace Infragistics.Win.UltraWinSchedule
 			{
 				this.Owners.Clear();
 				foreach (System.Xml.Linq.XElement e in root.Elements("Owner"))
-					this.Owners.Add((string)e.Attribute("Key"), (string)e.Attribute("Name")).Visible = (bool)e.Attribute("Visible");
+				{
+					Owner owner = this.Owners.Add((string)e.Attribute("Key"), (string)e.Attribute("Name"));
+					System.Drawing.Color color = System.Drawing.ColorTranslator.FromHtml((string)e.Attribute("Color"));
+					if (!color.IsEmpty)
+						owner.WorkingHourTimeSlotAppearance.BackColor = color;
+					owner.Visible = (bool)e.Attribute("Visible");
+				}
 			}
 			if ((categories & CalendarInfoCategories.Appointments) != 0)
 				foreach (System.Xml.Linq.XElement e in root.Elements("Appointment"))
@@ -379,7 +388,9 @@ namespace Infragistics.Win.UltraWinSchedule
 					{
 						AllDayEvent = (bool)e.Attribute("AllDay"),
 						OwnerKey = (string)e.Attribute("Owner"),
-						Subject = (string)e.Attribute("Subject")
+						Subject = (string)e.Attribute("Subject"),
+						Description = (string)e.Attribute("Description"),
+						Location = (string)e.Attribute("Location")
 					});
 		}
 

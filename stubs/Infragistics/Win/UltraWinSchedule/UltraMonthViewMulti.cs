@@ -205,6 +205,29 @@ namespace Infragistics.Win.UltraWinSchedule
 			manager.OnMouseUp(ref info);
 		}
 
+		/// <summary>The arrow keys reach the control.</summary>
+		protected override bool IsInputKey(System.Windows.Forms.Keys keyData)
+		{
+			System.Windows.Forms.Keys key = keyData & System.Windows.Forms.Keys.KeyCode;
+			return key == System.Windows.Forms.Keys.Left || key == System.Windows.Forms.Keys.Right || key == System.Windows.Forms.Keys.Up || key == System.Windows.Forms.Keys.Down || base.IsInputKey(keyData);
+		}
+
+		/// <summary>An arrow key selects the day before or after the active day (a week before or after with Up and Down), as a click on it does.</summary>
+		protected override void OnKeyDown(System.Windows.Forms.KeyEventArgs e)
+		{
+			base.OnKeyDown(e);
+			int days = e.KeyCode == System.Windows.Forms.Keys.Left ? -1 : e.KeyCode == System.Windows.Forms.Keys.Right ? 1 : e.KeyCode == System.Windows.Forms.Keys.Up ? -7 : e.KeyCode == System.Windows.Forms.Keys.Down ? 7 : 0;
+			if (days == 0 || e.Handled || this.CalendarInfo.SelectTypeDay == SelectType.None)
+				return;
+			Day day = this.CalendarInfo.GetDay(this.CalendarInfo.ActiveDay.Date.AddDays(days), true);
+			if (!day.EnabledResolved)
+				return;
+			this.CalendarInfo.ClearSelectedDays(null);
+			this.pivotDate = day.Date;
+			this.SelectFromPivot(day.Date);
+			e.Handled = true;
+		}
+
 		private int panFromX = -1;
 		private System.DateTime? pivotDate;
 		private bool dragPivot;

@@ -44,10 +44,15 @@ namespace Infragistics.Win.UltraWinSchedule
 		public TriFoldSectionStyle TriFoldStyleCenter { get; set; }
 		public TriFoldSectionStyle TriFoldStyleRight { get; set; }
 
-		/// <summary>Puts the print settings back to their defaults (the stand-in keeps no other state to reset).</summary>
+		/// <summary>Puts the print settings back to their defaults, with resetPrinterSettings also the page's orientation and margins.</summary>
 		public void Reset(bool resetPrinterSettings)
 		{
 			this.Reset();
+			if (resetPrinterSettings)
+			{
+				this.DefaultPageSettings.Landscape = false;
+				this.DefaultPageSettings.Margins = new System.Drawing.Printing.Margins();
+			}
 		}
 
 		/// <summary>Puts the print settings back to their defaults.</summary>
@@ -61,10 +66,13 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.Header.TextCenter = this.Footer.TextCenter = null;
 		}
 
-		/// <summary>Writes the print settings to the stream as XML.</summary>
+		/// <summary>Writes the print settings (with the page's orientation and margins) to the stream as XML.</summary>
 		public void SaveAsXml(System.IO.Stream stream)
 		{
+			System.Drawing.Printing.Margins margins = this.PageMargins;
 			new System.Xml.Linq.XElement("SchedulePrintDocument",
+				new System.Xml.Linq.XElement("Landscape", this.Landscape),
+				new System.Xml.Linq.XElement("Margins", new System.Xml.Linq.XAttribute("Left", margins.Left), new System.Xml.Linq.XAttribute("Right", margins.Right), new System.Xml.Linq.XAttribute("Top", margins.Top), new System.Xml.Linq.XAttribute("Bottom", margins.Bottom)),
 				new System.Xml.Linq.XElement("PrintStyle", this.PrintStyle),
 				new System.Xml.Linq.XElement("ExcludeNonWorkingDays", this.ExcludeNonWorkingDays),
 				new System.Xml.Linq.XElement("WeeklyLayoutStyle", this.WeeklyLayoutStyle),
@@ -77,6 +85,9 @@ namespace Infragistics.Win.UltraWinSchedule
 		public void LoadFromXml(System.IO.Stream stream)
 		{
 			System.Xml.Linq.XElement root = System.Xml.Linq.XElement.Load(stream);
+			System.Xml.Linq.XElement margins = root.Element("Margins");
+			this.DefaultPageSettings.Landscape = (bool)root.Element("Landscape");
+			this.DefaultPageSettings.Margins = new System.Drawing.Printing.Margins((int)margins.Attribute("Left"), (int)margins.Attribute("Right"), (int)margins.Attribute("Top"), (int)margins.Attribute("Bottom"));
 			this.PrintStyle = (SchedulePrintStyle)Enum.Parse(typeof(SchedulePrintStyle), (string)root.Element("PrintStyle"));
 			this.ExcludeNonWorkingDays = (bool)root.Element("ExcludeNonWorkingDays");
 			this.WeeklyLayoutStyle = (WeeklyLayoutStyle)Enum.Parse(typeof(WeeklyLayoutStyle), (string)root.Element("WeeklyLayoutStyle"));

@@ -23,7 +23,7 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 			for (int i = 0; i < Keys.Length; i++)
 			{
 				string key = Keys[i];
-				this.buttons[i] = new Button { Text = key, TabStop = false };
+				this.buttons[i] = new KeyButton { Text = key, TabStop = false };
 				this.buttons[i].Click += (sender, e) => this.Press(key);
 			}
 			this.Controls.AddRange(this.buttons);
@@ -117,6 +117,12 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 			this.Invalidate();
 		}
 
+		/// <summary>Enter is the calculator's "=": it comes to the calculator rather than to a dialog key of its container.</summary>
+		protected override bool IsInputKey(Keys keyData)
+		{
+			return keyData == System.Windows.Forms.Keys.Enter || base.IsInputKey(keyData);
+		}
+
 		protected override void OnKeyPress(KeyPressEventArgs e)
 		{
 			base.OnKeyPress(e);
@@ -148,6 +154,21 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 			ControlPaint.DrawBorder3D(e.Graphics, display, Border3DStyle.Sunken);
 			TextRenderer.DrawText(e.Graphics, this.Text, this.Font, Rectangle.Inflate(display, -3, 0), SystemColors.WindowText,
 				TextFormatFlags.Right | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine);
+		}
+
+		/// <summary>A key of the calculator: it never takes the focus, a press leaves (or puts) the keyboard in the calculator, so Enter works out the result.</summary>
+		private sealed class KeyButton : Button
+		{
+			public KeyButton()
+			{
+				this.SetStyle(ControlStyles.Selectable, false);
+			}
+
+			protected override void OnMouseDown(MouseEventArgs e)
+			{
+				this.Parent.Focus();
+				base.OnMouseDown(e);
+			}
 		}
 
 		void ISupportInitialize.BeginInit()

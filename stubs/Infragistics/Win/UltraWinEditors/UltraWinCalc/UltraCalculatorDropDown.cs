@@ -130,10 +130,21 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 					if (e.Button.Key == "=")
 					{
 						this.Value = this.calculator.DisplayValue;
-						this.calculatorDropDown.Close();
+						// Closed as its Escape closes it, which lets go of the keyboard (after Mono's Close() the hidden drop-down still takes every key).
+						Message escape = Message.Create(this.calculatorDropDown.Handle, 0x100, (IntPtr)Keys.Escape, IntPtr.Zero);
+						if (!this.calculatorDropDown.PreProcessMessage(ref escape))
+							this.calculatorDropDown.Close();
 					}
 				};
 				this.calculatorDropDown = new ToolStripDropDown { Padding = Padding.Empty };
+				// Enter goes on to the calculator (its "="), not to the drop-down's item under the mouse, which would close it unchanged.
+				this.calculatorDropDown.PreviewKeyDown += (sender, e) => e.IsInputKey |= e.KeyCode == Keys.Enter;
+				// Closed by "=", Enter or Escape, it gives the keyboard back to the control (a click elsewhere keeps it where it went).
+				this.calculatorDropDown.Closed += (sender, e) =>
+				{
+					if (e.CloseReason != ToolStripDropDownCloseReason.AppClicked)
+						this.Focus();
+				};
 				this.calculatorDropDown.Items.Add(new ToolStripControlHost(this.calculator) { AutoSize = false, Margin = Padding.Empty, Padding = Padding.Empty, Size = this.calculator.Size });
 			}
 			decimal shown;
