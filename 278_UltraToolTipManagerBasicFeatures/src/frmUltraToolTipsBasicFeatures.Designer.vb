@@ -319,7 +319,7 @@ Partial Class frmUltraToolTipsBasicFeatures
         'txtCustomImage
         '
         resources.ApplyResources(Me.txtCustomImage, "txtCustomImage")
-        resources.ApplyResources(EditorButton1, "EditorButton1")
+        resources.ApplyResources(EditorButton1, "editorButton1")
         Me.txtCustomImage.ButtonsRight.Add(EditorButton1)
         Me.txtCustomImage.Name = "txtCustomImage"
         Me.txtCustomImage.ReadOnly = True
