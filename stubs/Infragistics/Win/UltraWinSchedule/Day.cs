@@ -47,11 +47,6 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		private bool selected;
 
-		internal void Unselect()
-		{
-			this.selected = false;
-		}
-
 		/// <summary>Whether the day is selected (its calendar's selected date ranges hold it): selecting it adds it to them, which raises the calendar's AfterSelectedDateRangeChange.</summary>
 		public bool Selected
 		{
@@ -67,7 +62,7 @@ namespace Infragistics.Win.UltraWinSchedule
 				{
 					// With single day selection the day replaces the days selected before.
 					if (this.CalendarInfo.SelectTypeDay == SelectType.Single)
-						this.CalendarInfo.ClearSelectedDays(this);
+						this.CalendarInfo.SelectedDateRanges.Clear();
 					this.CalendarInfo.SelectedDateRanges.Add(this.Date, this.Date);
 					this.CalendarInfo.OnAfterSelectedDateRangeChange();
 				}

@@ -86,15 +86,6 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>Raised after days were selected (by a day's Selected).</summary>
 		public event System.EventHandler AfterSelectedDateRangeChange;
 
-		/// <summary>Clears the selected date ranges and the selection of the calendar's days but the one given.</summary>
-		internal void ClearSelectedDays(Day keep)
-		{
-			this.SelectedDateRanges.Clear();
-			foreach (Day day in this.days.Values)
-				if (day != keep)
-					day.Unselect();
-		}
-
 		/// <summary>Raised before days are selected (by a day's Selected).</summary>
 		public event BeforeSelectedDateRangeChangeEventHandler BeforeSelectedDateRangeChange;
 

@@ -172,7 +172,7 @@ namespace Infragistics.Win.UltraWinSchedule
 				return;
 			}
 			if ((Control.ModifierKeys & Keys.Control) == 0)
-				this.CalendarInfo.ClearSelectedDays(null);
+				this.CalendarInfo.SelectedDateRanges.Clear();
 			for (DateTime d = first; d <= last; d = d.AddDays(1))
 			{
 				Day day = this.CalendarInfo.GetDay(d, true);

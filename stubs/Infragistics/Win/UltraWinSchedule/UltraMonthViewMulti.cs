@@ -142,7 +142,7 @@ namespace Infragistics.Win.UltraWinSchedule
 				if (this.CalendarInfo.SelectTypeDay == SelectType.None)
 					return;
 				if ((System.Windows.Forms.Control.ModifierKeys & System.Windows.Forms.Keys.Control) == 0)
-					this.CalendarInfo.ClearSelectedDays(null);
+					this.CalendarInfo.SelectedDateRanges.Clear();
 				// An unset SelectTypeDay selects ranges, as Extended does.
 				bool extended = this.SelectsRanges;
 				if (!extended || (System.Windows.Forms.Control.ModifierKeys & System.Windows.Forms.Keys.Shift) == 0 || !this.pivotDate.HasValue)
@@ -179,7 +179,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			MonthViewMulti.DayUIElement over = this.dragPivot && e.Button == System.Windows.Forms.MouseButtons.Left ? this.FindElement<MonthViewMulti.DayUIElement>(this.UIElement, e.Location, false) : null;
 			if (over != null && over.Day.EnabledResolved && over.Day != this.CalendarInfo.ActiveDay)
 			{
-				this.CalendarInfo.ClearSelectedDays(null);
+				this.CalendarInfo.SelectedDateRanges.Clear();
 				this.SelectFromPivot(over.Day.Date);
 			}
 			if (manager == null || this.dragItem == null || e.Button != System.Windows.Forms.MouseButtons.Left)
@@ -222,7 +222,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			Day day = this.CalendarInfo.GetDay(this.CalendarInfo.ActiveDay.Date.AddDays(days), true);
 			if (!day.EnabledResolved)
 				return;
-			this.CalendarInfo.ClearSelectedDays(null);
+			this.CalendarInfo.SelectedDateRanges.Clear();
 			this.pivotDate = day.Date;
 			this.SelectFromPivot(day.Date);
 			e.Handled = true;

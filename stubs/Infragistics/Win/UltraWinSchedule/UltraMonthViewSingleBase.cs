@@ -188,7 +188,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			Day day = e.Button == System.Windows.Forms.MouseButtons.Left && !this.InAppointmentGesture ? this.GetDayFromPoint(e.X, e.Y) : null;
 			if (day == null || this.ShowMoreItems(e.Location))
 				return;
-			this.CalendarInfo.ClearSelectedDays(null);
+			this.CalendarInfo.SelectedDateRanges.Clear();
 			this.CalendarInfo.GetDay(day.Date, true).Selected = true;
 			this.CalendarInfo.ActivateDay(day.Date);
 			// A click on a note selects it (Ctrl adds it); a click elsewhere drops the selected notes.
