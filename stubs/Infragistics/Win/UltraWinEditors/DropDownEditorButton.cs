@@ -44,30 +44,36 @@ namespace Infragistics.Win.UltraWinEditors
 		}
 
 		/// <summary>
-		/// Drops the control down: the owning control raises BeforeEditorButtonDropDown first (a cancel keeps it closed); the control shows
-		/// whole within its parent under the editor (above it where there is more room there, no taller than the room) and takes the keyboard.
+		/// Drops the control down: the control is placed whole within its parent under the editor (above it where there is more room there,
+		/// no taller than the room) before the owning control raises BeforeEditorButtonDropDown, so that what the handler scrolls into view
+		/// stays in view; a cancel keeps it closed. The control then shows and takes the keyboard.
 		/// A button with no control is not left dropped down: the owner's handler drops down what it drops, on each press.
 		/// </summary>
 		public bool DropDown()
 		{
 			if (this.IsDroppedDown)
 				return true;
+			Control editor = this.Owner as Control;
+			Control parent = this.control != null ? this.control.Parent : null;
+			if (this.control != null)
+				this.controlHeight = this.control.Height;
+			if (editor != null && editor.Parent != null && parent != null)
+			{
+				Rectangle at = parent.RectangleToClient(editor.Parent.RectangleToScreen(editor.Bounds));
+				// A parent not shown yet (a tab page not selected) has no size of its own to fit in.
+				int below = parent.Visible ? parent.ClientSize.Height - at.Bottom : this.controlHeight, above = at.Top;
+				int height = System.Math.Min(this.controlHeight, System.Math.Max(below, above));
+				this.control.Bounds = new Rectangle(at.Left, below >= height ? at.Bottom : at.Top - height, this.control.Width, height);
+			}
 			if (this.Owner != null && this.Owner.OnBeforeEditorButtonDropDown(new BeforeEditorButtonDropDownEventArgs { Button = this }))
+			{
+				if (this.control != null)
+					this.control.Height = this.controlHeight;
 				return false;
+			}
 			this.IsDroppedDown = this.control != null;
 			if (this.control != null)
 			{
-				Control editor = this.Owner as Control;
-				Control parent = this.control.Parent;
-				this.controlHeight = this.control.Height;
-				if (editor != null && editor.Parent != null && parent != null)
-				{
-					Rectangle at = parent.RectangleToClient(editor.Parent.RectangleToScreen(editor.Bounds));
-					// A parent not shown yet (a tab page not selected) has no size of its own to fit in.
-					int below = parent.Visible ? parent.ClientSize.Height - at.Bottom : this.controlHeight, above = at.Top;
-					int height = System.Math.Min(this.controlHeight, System.Math.Max(below, above));
-					this.control.Bounds = new Rectangle(at.Left, below >= height ? at.Bottom : at.Top - height, this.control.Width, height);
-				}
 				this.control.Visible = true;
 				this.control.BringToFront();
 				this.control.Focus();

@@ -29,30 +29,32 @@ namespace Infragistics.Win.UltraWinGrid
 			this.values.AddRange(current);
 		}
 
-		/// <summary>Where the summary is shown: its own display area unless Default, else the band's or the layout's override (where set), else the bottom.</summary>
+		/// <summary>Where the summary is shown: its own display area unless Default, else the band's or the layout's override (where not Default, None included), else the Default place: below each list of data rows and in the group-by rows.</summary>
 		internal SummaryDisplayAreas GetDisplayArea(SummarySettings settings)
 		{
 			if (settings.SummaryDisplayArea != SummaryDisplayAreas.Default)
 				return settings.SummaryDisplayArea;
 			UltraGridBand band = this.rows.Band;
 			foreach (UltraGridOverride over in new[] { band.Override, band.Layout == null ? null : band.Layout.Override })
-				if (over != null && over.SummaryDisplayArea != SummaryDisplayAreas.None && over.SummaryDisplayArea != SummaryDisplayAreas.Default)
+				if (over != null && over.SummaryDisplayArea != SummaryDisplayAreas.Default)
 					return over.SummaryDisplayArea;
-			return SummaryDisplayAreas.Bottom;
+			return SummaryDisplayAreas.Bottom | SummaryDisplayAreas.InGroupByRows;
 		}
 
 		/// <summary>
-		/// The summary lines shown above (top) or below the rows: each summary stands under its position column (a
+		/// The summary lines shown above (top) or below the rows: those in the Top or TopFixed (Bottom or BottomFixed) area, where
+		/// the rows are group-by rows only those also in the GroupByRowsFooter area. Each summary stands under its position column (a
 		/// Left, Center or Right summary under the first, middle or last shown column); several under one column go
 		/// on successive lines. Each line lists its values.
 		/// </summary>
 		internal List<List<SummaryValue>> GetLines(bool top)
 		{
-			return this.GetLines(top ? SummaryDisplayAreas.Top | SummaryDisplayAreas.TopFixed : SummaryDisplayAreas.Bottom | SummaryDisplayAreas.BottomFixed);
+			return this.GetLines(top ? SummaryDisplayAreas.Top | SummaryDisplayAreas.TopFixed : SummaryDisplayAreas.Bottom | SummaryDisplayAreas.BottomFixed,
+				this.rows != null && this.rows.FirstOrDefault() is UltraGridGroupByRow ? SummaryDisplayAreas.GroupByRowsFooter : SummaryDisplayAreas.None);
 		}
 
-		/// <summary>The summary lines of the summaries shown in one of the areas (a group's footer: GroupByRowsFooter).</summary>
-		internal List<List<SummaryValue>> GetLines(SummaryDisplayAreas areas)
+		/// <summary>The summary lines of the summaries shown in one of the areas (in group-by rows: InGroupByRows) and in every area of alsoIn.</summary>
+		internal List<List<SummaryValue>> GetLines(SummaryDisplayAreas areas, SummaryDisplayAreas alsoIn = SummaryDisplayAreas.None)
 		{
 			List<List<SummaryValue>> lines = new List<List<SummaryValue>>();
 			if (this.rows == null || this.rows.Band.Summaries.Count == 0)
@@ -66,7 +68,7 @@ namespace Infragistics.Win.UltraWinGrid
 			foreach (SummaryValue value in this.values)
 			{
 				SummaryDisplayAreas area = this.GetDisplayArea(value.SummarySettings);
-				if ((area & areas) == 0)
+				if ((area & areas) == 0 || (area & alsoIn) != alsoIn)
 					continue;
 				UltraGridColumn column = this.GetPositionColumn(value.SummarySettings, shown);
 				if (column == null || !shown.Contains(column))

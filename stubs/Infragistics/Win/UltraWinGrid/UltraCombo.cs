@@ -33,7 +33,7 @@ namespace Infragistics.Win.UltraWinGrid
 				if (this.InitializeLayout != null)
 					this.InitializeLayout(this, e);
 			};
-			SetUpList(this.list, row =>
+			SetUpList(this.list, this, row =>
 			{
 				this.SelectRow(row);
 				this.PerformAction(UltraComboAction.CloseDropdown);
@@ -42,8 +42,8 @@ namespace Infragistics.Win.UltraWinGrid
 			this.list.LostFocus += (sender, e) => this.CloseListUnlessFocused();
 		}
 
-		/// <summary>Makes the grid a list that shows dropped down (the combo's, a grid cell's drop-down's): it keeps its own position in the rows and shows no group-by box; a click on a row picks it, and only its filter row is edited.</summary>
-		internal static void SetUpList(UltraGrid list, Action<UltraGridRow> pick)
+		/// <summary>Makes the grid a list that shows dropped down (the combo's, a grid cell's drop-down's): it keeps its own position in the rows and shows no group-by box; a click on a row picks it, a header press gives the keyboard back to the owner, and only its filter row is edited.</summary>
+		internal static void SetUpList(UltraGrid list, System.Windows.Forms.Control owner, Action<UltraGridRow> pick)
 		{
 			list.BindingContext = new System.Windows.Forms.BindingContext();
 			list.TabStop = false;
@@ -54,6 +54,11 @@ namespace Infragistics.Win.UltraWinGrid
 					pick(e.Cell.Row);
 			};
 			list.BeforeEnterEditMode += (sender, e) => e.Cancel = list.ActiveCell == null || list.ActiveCell.Row.ListObject != null;
+			list.MouseUp += (sender, e) =>
+			{
+				if (list.Focused && System.Linq.Enumerable.Any(list.GetHeaderBounds(), b => b.Value.Contains(e.Location)))
+					owner.Focus();
+			};
 		}
 
 		/// <summary>

@@ -244,7 +244,7 @@ namespace Infragistics.Win.UltraWinGrid
 				if (this.list == null)
 				{
 					this.list = this.owner.NewShownList();
-					UltraCombo.SetUpList(this.list, row =>
+					UltraCombo.SetUpList(this.list, this, row =>
 					{
 						this.SelectedIndex = row.ListIndex;
 						this.OnSelectionChangeCommitted(EventArgs.Empty);
@@ -252,8 +252,6 @@ namespace Infragistics.Win.UltraWinGrid
 						this.CloseList();
 					});
 					this.list.LostFocus += (sender, e) => this.BeginInvoke((Action)this.LeaveUnlessFocused);
-					// Once a header click has sorted the rows, the keys go to the cell again (Up and Down go through the rows in their new order).
-					this.list.AfterSortChange += (sender, e) => this.Focus();
 				}
 				int width = System.Linq.Enumerable.Sum(System.Linq.Enumerable.Where(this.list.DisplayLayout.Bands[0].Columns, c => !c.Hidden), c => c.Width) + 2 * System.Windows.Forms.SystemInformation.VerticalScrollBarWidth;
 				UltraCombo.PlaceList(this.list, this, this.MaxDropDownItems, width, this.RowAt(this.SelectedIndex));

@@ -49,7 +49,7 @@ namespace Infragistics.Win.UltraWinGrid
 				lines.Add(this.displayLayout.GroupByBox);
 		}
 
-		/// <summary>The rows of a group: each shown row, and under an expanded row its rows (the child bands' rows under a data row); false for rows that are no group's.</summary>
+		/// <summary>The rows of a group between its summary lines: each shown row, and under an expanded row its rows (the child bands' rows under a data row); false for rows that are no group's.</summary>
 		private bool AddGroupByLines(RowsCollection rows, List<object> lines)
 		{
 			if (rows.GroupSource == null)
@@ -57,6 +57,7 @@ namespace Infragistics.Win.UltraWinGrid
 			// A group's data rows show their band's headers above them unless they show once above the group-by rows (UltraGrid.HeaderPlacement.cs).
 			if (rows.Count > 0 && !rows[0].IsGroupByRow && this.ShowsHeadersAbove(rows))
 				this.AddColumnHeaderLines(rows, lines);
+			this.AddSummaryLines(rows, lines, true);
 			int rowEnd = -1;
 			foreach (UltraGridRow row in rows)
 			{
@@ -70,8 +71,7 @@ namespace Infragistics.Win.UltraWinGrid
 					foreach (RowsCollection childRows in row.ChildRowsCollections)
 						this.AddLines(childRows, lines);
 			}
-			// The group's footer: its summaries shown in group-by row footers, over the group's rows.
-			lines.AddRange(rows.SummaryValues.GetLines(SummaryDisplayAreas.GroupByRowsFooter));
+			this.AddSummaryLines(rows, lines, false);
 			return true;
 		}
 

@@ -114,7 +114,8 @@ namespace Infragistics.Win.UltraWinGrid
 		private readonly EmptyRowSettings emptyRowSettings = new EmptyRowSettings();
 		public int MaxColScrollRegions { get; set; }
 		public int MaxRowScrollRegions { get; set; }
-		public bool UseFixedHeaders { get; set; }
+		public bool UseFixedHeaders { get { return this.useFixedHeaders; } set { this.useFixedHeaders = value; if (this.Grid != null) this.Grid.Invalidate(); } }
+		private bool useFixedHeaders;
 		public ScrollBounds ScrollBounds { get; set; }
 		public ScrollStyle ScrollStyle { get; set; }
 		/// <summary>How the bands show; OutlookGroupBy shows the group-by box and groups the rows by their band's group-by columns (a change shows at once).</summary>

@@ -5,7 +5,7 @@ namespace Infragistics.Win.UltraWinGrid
 	{
 		/// <summary>Where the summaries show; a change draws the grid again.</summary>
 		public SummaryDisplayAreas SummaryDisplayArea { get { return this.summaryDisplayArea; } set { this.summaryDisplayArea = value; this.Repaint(); } }
-		private SummaryDisplayAreas summaryDisplayArea;
+		private SummaryDisplayAreas summaryDisplayArea = SummaryDisplayAreas.Default;
 		public Appearance GroupBySummaryValueAppearance { get; set; } = new Appearance();
 		public GroupBySummaryDisplayStyle GroupBySummaryDisplayStyle { get { return this.groupBySummaryDisplayStyle; } set { this.groupBySummaryDisplayStyle = value; this.Repaint(); } }
 		private GroupBySummaryDisplayStyle groupBySummaryDisplayStyle;
@@ -249,7 +249,7 @@ namespace Infragistics.Win.UltraWinGrid
 		public UIElementBorderStyle BorderStyleCardArea { get; set; }
 		public UIElementBorderStyle BorderStyleHeader { get; set; }
 
-		/// <summary>Puts every setting back to its default: values to their type's default, appearances to new empty ones.</summary>
+		/// <summary>Puts every setting back to its default: values to their type's default (SummaryDisplayArea to Default), appearances to new empty ones.</summary>
 		public void Reset()
 		{
 			foreach (System.Reflection.PropertyInfo property in typeof(UltraGridOverride).GetProperties())
@@ -261,6 +261,7 @@ namespace Infragistics.Win.UltraWinGrid
 				else
 					property.SetValue(this, property.PropertyType.IsValueType ? System.Activator.CreateInstance(property.PropertyType) : null, null);
 			}
+			this.summaryDisplayArea = SummaryDisplayAreas.Default;
 		}
 		public Appearance DataErrorCellAppearance { get; set; } = new Appearance();
 

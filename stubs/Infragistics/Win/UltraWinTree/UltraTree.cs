@@ -799,6 +799,8 @@ namespace Infragistics.Win.UltraWinTree
 
 		private void LoadDocument(XmlDocument document)
 		{
+			if (document.DocumentElement.Name != "UltraTree" || document.DocumentElement["Override"] == null)
+				throw new FormatException("The file holds no tree layout.");
 			this.selectedNodes.Clear();
 			this.activeNode = null;
 			this.nodes.Clear();

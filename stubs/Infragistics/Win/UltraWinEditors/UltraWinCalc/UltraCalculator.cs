@@ -1,4 +1,5 @@
 // Stand-in for the vendor control library (not its code): a calculator (a display over plain buttons).
+using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
@@ -6,19 +7,26 @@ using System.Windows.Forms;
 namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 {
 	/// <summary>
-	/// The display (the control's Text) over a grid of buttons: digits, point, the four operations, equals and clear. Pressing
-	/// them, or typing their keys (Enter for equals), works the result out in the display; each press raises AfterButtonClicked.
+	/// The display (the control's Text) over a grid of buttons: digits, point, the four operations, equals and clear, then the
+	/// buttons a calculator drop-down gives it (Backspace takes back the last digit). Pressing them, or typing their keys (Enter for equals, a button's
+	/// KeyCodeValue for it), works the result out in the display; each press raises AfterButtonClicked.
 	/// </summary>
 	public class UltraCalculator : Control, ISupportInitialize
 	{
 		private static readonly string[] Keys = { "7", "8", "9", "/", "4", "5", "6", "*", "1", "2", "3", "-", "0", ".", "=", "+", "C" };
 		private const int DisplayHeight = 24;
 		private readonly Button[] buttons = new Button[Keys.Length];
+		private readonly List<Button> shownButtons = new List<Button>();
 		private decimal? kept;
 		private string operation;
 		private bool startNumber = true, pressing;
 
-		public UltraCalculator()
+		public UltraCalculator() : this(new CalculatorButtonsCollection())
+		{
+		}
+
+		/// <summary>A calculator that shows the given buttons (a calculator drop-down's).</summary>
+		internal UltraCalculator(CalculatorButtonsCollection buttons)
 		{
 			for (int i = 0; i < Keys.Length; i++)
 			{
@@ -28,10 +36,22 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 			}
 			this.Controls.AddRange(this.buttons);
 			this.Text = "0";
+			this.calculatorButtons = buttons;
+			foreach (CalculatorButton button in buttons)
+			{
+				string key = button.Key;
+				Button shown = new KeyButton { Text = button.Text ?? key, TabStop = false };
+				shown.Click += (sender, e) => this.Press(key);
+				this.shownButtons.Add(shown);
+			}
+			this.Controls.AddRange(this.shownButtons.ToArray());
 		}
 
-		/// <summary>What the display shows for a division by zero.</summary>
-		private const string DivideByZeroText = "Cannot divide by zero";
+		/// <summary>The buttons shown after the calculator's own; each presses the key its Key names.</summary>
+		private readonly CalculatorButtonsCollection calculatorButtons;
+
+		/// <summary>What the display shows for a division by zero, and for a result past the number range.</summary>
+		private const string DivideByZeroText = "Cannot divide by zero", OverflowText = "Overflow";
 
 		/// <summary>Raised after a calculator button was pressed.</summary>
 		public event System.EventHandler<CalculatorButtonEventArgs> AfterButtonClicked;
@@ -52,7 +72,7 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 			}
 		}
 
-		/// <summary>Presses the button of the key: a digit or point adds to the number shown, an operation or equals works out what is pending, C clears.</summary>
+		/// <summary>Presses the button of the key: a digit or point adds to the number shown, Backspace takes its last one back, an operation or equals works out what is pending, C clears.</summary>
 		private void Press(string key)
 		{
 			this.pressing = true;
@@ -75,25 +95,35 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 					this.operation = null;
 					this.startNumber = true;
 				}
-				else if (this.kept.HasValue && this.operation == "/" && !this.startNumber && shown == 0)
+				else if (key == "Backspace")
 				{
-					// Division by zero shows an error in the display and ends the calculation (the next key starts afresh).
-					this.Text = DivideByZeroText;
-					this.kept = null;
-					this.operation = null;
-					this.startNumber = true;
+					if (!this.startNumber)
+					{
+						this.Text = this.Text.Length > 1 ? this.Text.Substring(0, this.Text.Length - 1) : "0";
+						this.startNumber = this.Text == "0";
+					}
 				}
 				else
 				{
-					if (this.kept.HasValue && this.operation != null && !this.startNumber)
+					try
 					{
-						decimal result = this.operation == "+" ? this.kept.Value + shown : this.operation == "-" ? this.kept.Value - shown
-							: this.operation == "*" ? this.kept.Value * shown : this.kept.Value / shown;
-						this.Text = result.ToString();
-						shown = result;
+						if (this.kept.HasValue && this.operation != null && !this.startNumber)
+						{
+							decimal result = this.operation == "+" ? this.kept.Value + shown : this.operation == "-" ? this.kept.Value - shown
+								: this.operation == "*" ? this.kept.Value * shown : this.kept.Value / shown;
+							this.Text = result.ToString();
+							shown = result;
+						}
+						this.kept = shown;
+						this.operation = key == "=" ? null : key;
 					}
-					this.kept = shown;
-					this.operation = key == "=" ? null : key;
+					catch (System.ArithmeticException error)
+					{
+						// A division by zero or a result past the number range shows an error in the display and ends the calculation (the next key starts afresh).
+						this.Text = error is System.DivideByZeroException ? DivideByZeroText : OverflowText;
+						this.kept = null;
+						this.operation = null;
+					}
 					this.startNumber = true;
 				}
 			}
@@ -123,6 +153,18 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 			return keyData == System.Windows.Forms.Keys.Enter || base.IsInputKey(keyData);
 		}
 
+		/// <summary>The key one of those buttons names (its KeyCodeValue or KeyCodeAlternateValue) presses it.</summary>
+		protected override void OnKeyDown(KeyEventArgs e)
+		{
+			base.OnKeyDown(e);
+			foreach (CalculatorButton button in this.calculatorButtons)
+				if (!e.Handled && ((int)e.KeyCode == button.KeyCodeValue || (int)e.KeyCode == button.KeyCodeAlternateValue))
+				{
+					this.Press(button.Key);
+					e.Handled = e.SuppressKeyPress = true;
+				}
+		}
+
 		protected override void OnKeyPress(KeyPressEventArgs e)
 		{
 			base.OnKeyPress(e);
@@ -134,16 +176,22 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 			}
 		}
 
-		/// <summary>The display row holds C at its right; the other buttons fill the rest in four rows of four.</summary>
+		/// <summary>The display row holds C at its right; the other buttons fill the rest in four rows of four, then the drop-down's buttons in rows of up to four sharing the width.</summary>
 		protected override void OnLayout(LayoutEventArgs levent)
 		{
 			base.OnLayout(levent);
 			if (this.buttons[Keys.Length - 1] == null)
 				return;
-			int width = this.ClientSize.Width / 4, height = System.Math.Max(1, (this.ClientSize.Height - DisplayHeight) / 4);
+			int rows = 4 + (this.shownButtons.Count + 3) / 4;
+			int width = this.ClientSize.Width / 4, height = System.Math.Max(1, (this.ClientSize.Height - DisplayHeight) / rows);
 			for (int i = 0; i < 16; i++)
 				this.buttons[i].Bounds = new Rectangle(i % 4 * width, DisplayHeight + i / 4 * height, width, height);
 			this.buttons[16].Bounds = new Rectangle(3 * width, 0, width, DisplayHeight);
+			for (int i = 0; i < this.shownButtons.Count; i++)
+			{
+				int inRow = System.Math.Min(4, this.shownButtons.Count - i / 4 * 4), rowWidth = this.ClientSize.Width / inRow;
+				this.shownButtons[i].Bounds = new Rectangle(i % 4 * rowWidth, DisplayHeight + (4 + i / 4) * height, rowWidth, height);
+			}
 		}
 
 		protected override void OnPaint(PaintEventArgs e)

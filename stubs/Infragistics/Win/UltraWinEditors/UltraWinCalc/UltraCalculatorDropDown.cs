@@ -124,7 +124,8 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 		{
 			if (this.calculatorDropDown == null)
 			{
-				this.calculator = new UltraCalculator { Size = new System.Drawing.Size(Math.Max(160, this.Width), 150) };
+				// It shows the control's Buttons, a row taller for each four of them.
+				this.calculator = new UltraCalculator(this.Buttons) { Size = new System.Drawing.Size(Math.Max(160, this.Width), 150 + (this.Buttons.Count + 3) / 4 * 31) };
 				this.calculator.AfterButtonClicked += (sender, e) =>
 				{
 					if (e.Button.Key == "=")
