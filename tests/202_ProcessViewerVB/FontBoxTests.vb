@@ -17,6 +17,7 @@ Public Class FontBoxTests
     Public Sub Load_ShowsTheFormsFontInTheFormatToolbar()
         Dim form As New Form1()
         Try
+            form.timer1.Enabled = False
             form.Show()
             form.timer1.Enabled = False
             Dim boxes = Function() All(form).OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.OfType(Of ToolStripComboBox)()).ToArray()

@@ -9,8 +9,11 @@ Public Class Form1Tests
     Private ReadOnly form As New Form1()
 
     Public Sub New()
+        ' The tests run the load timer's handler themselves (LoadProcesses), not at the timer's moment: the timer
+        ' runs from the form's construction (on a busy machine it can tick before the form has its window) and
+        ' again from its activation in Show.
+        form.timer1.Enabled = False
         form.Show()
-        ' The tests run the load timer's handler themselves (LoadProcesses), not at the timer's moment.
         form.timer1.Enabled = False
         Application.DoEvents()
     End Sub

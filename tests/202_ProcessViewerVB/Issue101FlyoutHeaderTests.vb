@@ -11,6 +11,7 @@ Public Class Issue101FlyoutHeaderTests
     Public Sub FlyingOutUnpinnedActiveThreads_ShowsItsColumnHeadersOnScreen()
         Dim form As New Form1()
         Try
+            form.timer1.Enabled = False
             form.Show()
             form.timer1.Enabled = False
             Application.DoEvents()

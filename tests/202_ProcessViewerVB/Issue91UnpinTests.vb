@@ -10,6 +10,7 @@ Public Class Issue91UnpinTests
     Public Sub UnpinningActiveThreads_ShowsItsTabOnItsSide_WhichFliesItOut()
         Dim form As New Form1()
         Try
+            form.timer1.Enabled = False
             form.Show()
             form.timer1.Enabled = False
             Application.DoEvents()
