@@ -51,7 +51,7 @@ Public Class SamplesFormTests
                 Assert.Equal(1.5F, Panel(form, "uzpGrid").ZoomFactor)
                 Dim uzp = Member(Of UltraZoomPanel)(form, "uzpGrid")
                 Assert.Equal(uzp.Font.Size * 1.5, Member(Of Control)(form, "ugdMyGrid").Font.Size, 2)
-                Assert.Equal(CInt(uzp.ClientSize.Width * 1.5), uzp.ClientArea.Width)
+                Assert.Equal(New Size(900, 720), Member(Of Control)(form, "ugdMyGrid").Size)
                 Assert.Equal(String.Format("Zoom: {0:P0}", 1.5F), Member(Of UltraLabel)(form, "ulbZoomFactor").Text)
                 Assert.Equal(1.0F, Panel(form, "uzpTree").ZoomFactor)
             End Sub)

@@ -136,11 +136,19 @@ namespace Infragistics.Win.UltraWinEditors
 		/// <summary>Raised when Value changes.</summary>
 		public event System.EventHandler ValueChanged;
 
-		/// <summary>
-		/// An amount typed into the editor becomes its Value when the editor is left; text that is no amount (an emptied box), or an
-		/// amount below MinValue or above MaxValue (limits apply once MinValue is below MaxValue, as in Spin), shows the Value again.
-		/// </summary>
+		/// <summary>The typed amount becomes the Value when the editor is left (TakeTypedAmount).</summary>
 		protected override void OnLeave(EventArgs e)
+		{
+			this.TakeTypedAmount();
+			base.OnLeave(e);
+		}
+
+		/// <summary>
+		/// An amount typed into the editor becomes its Value (when the editor is left, and before a button's handler reads it); text
+		/// that is no amount (an emptied box), or an amount below MinValue or above MaxValue (limits apply once MinValue is below
+		/// MaxValue, as in Spin), shows the Value again.
+		/// </summary>
+		private void TakeTypedAmount()
 		{
 			decimal typed;
 			if (decimal.TryParse(this.Text, System.Globalization.NumberStyles.Currency, System.Globalization.CultureInfo.CurrentCulture, out typed)
@@ -148,7 +156,6 @@ namespace Infragistics.Win.UltraWinEditors
 				this.Value = typed;
 			else
 				this.Text = this.value.ToString(this.FormatString);
-			base.OnLeave(e);
 		}
 
 		void ISupportInitialize.BeginInit()
@@ -174,18 +181,21 @@ namespace Infragistics.Win.UltraWinEditors
 
 		void IEditorButtonOwner.OnEditorButtonClick(EditorButtonEventArgs e)
 		{
+			this.TakeTypedAmount();
 			if (this.EditorButtonClick != null)
 				this.EditorButtonClick(this, e);
 		}
 
 		void IEditorButtonOwner.OnEditorSpinButtonClick(SpinButtonClickEventArgs e)
 		{
+			this.TakeTypedAmount();
 			if (this.EditorSpinButtonClick != null)
 				this.EditorSpinButtonClick(this, e);
 		}
 
 		bool IEditorButtonOwner.OnBeforeEditorButtonDropDown(BeforeEditorButtonDropDownEventArgs e)
 		{
+			this.TakeTypedAmount();
 			if (this.BeforeEditorButtonDropDown != null)
 				this.BeforeEditorButtonDropDown(this, e);
 			return e.Cancel;

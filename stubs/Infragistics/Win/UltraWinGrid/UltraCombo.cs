@@ -63,7 +63,7 @@ namespace Infragistics.Win.UltraWinGrid
 
 		/// <summary>
 		/// Places the list on the form under the control, maxItems rows high (8 where it is not set) with a scroll bar for the others, at least
-		/// as wide as the control, the row active (the list hides while there are no rows).
+		/// as wide as the control and inside the form, the row active (the list hides while there are no rows).
 		/// </summary>
 		internal static void PlaceList(UltraGrid list, System.Windows.Forms.Control under, int maxItems, int width, UltraGridRow active)
 		{
@@ -77,7 +77,10 @@ namespace Infragistics.Win.UltraWinGrid
 			// Where the form has no room below for the list, it opens above (where there is room there).
 			if (at.Y + height > form.ClientSize.Height && at.Y - under.Height - height >= 0)
 				at.Y -= under.Height + height;
-			list.Bounds = new System.Drawing.Rectangle(at.X, at.Y, Math.Max(under.Width, width), height);
+			// The list lies inside the form: no wider than it, moved left as far as its width needs (its columns and scroll bar show).
+			int listWidth = Math.Min(Math.Max(under.Width, width), form.ClientSize.Width);
+			at.X = Math.Max(0, Math.Min(at.X, form.ClientSize.Width - listWidth));
+			list.Bounds = new System.Drawing.Rectangle(at.X, at.Y, listWidth, height);
 			list.Visible = list.Rows.Count > 0;
 			list.BringToFront();
 			// The list's first paint finds whether its horizontal bar takes room from the rows: the row is scrolled into view after it.
@@ -101,6 +104,32 @@ namespace Infragistics.Win.UltraWinGrid
 			System.Collections.Generic.List<UltraGridRow> shown = System.Linq.Enumerable.ToList(System.Linq.Enumerable.Where(rows, r => !r.HiddenResolved));
 			int index = shown.IndexOf(current);
 			return shown.Count == 0 ? null : shown[index < 0 ? 0 : Math.Max(0, Math.Min(shown.Count - 1, index + (down ? 1 : -1)))];
+		}
+
+		/// <summary>
+		/// Whether the message is a turn of the mouse wheel that the open list takes: the wheel goes to the focused owner (and on to the
+		/// controls holding it, such as the grid behind), so the owner hands it to the list, whose scroll bar moves 3 rows a notch.
+		/// </summary>
+		internal static bool WheelsList(System.Windows.Forms.Message m, UltraGrid list, bool listShown)
+		{
+			const int MouseWheel = 0x20A;
+			if (m.Msg != MouseWheel || !listShown)
+				return false;
+			int delta = (short)(((long)m.WParam >> 16) & 0xFFFF);
+			System.Windows.Forms.VScrollBar bar = System.Linq.Enumerable.FirstOrDefault(System.Linq.Enumerable.OfType<System.Windows.Forms.VScrollBar>(list.Controls), b => b.Visible);
+			if (bar == null || delta == 0)
+				return true;
+			// The bar never moves against the wheel (the grid shows the last rows whole, a little past the bar's last page).
+			int step = bar.Value - Math.Sign(delta) * 3 * bar.SmallChange;
+			bar.Value = delta < 0 ? Math.Max(bar.Value, Math.Min(bar.Maximum - bar.LargeChange + 1, step)) : Math.Min(bar.Value, Math.Max(bar.Minimum, step));
+			return true;
+		}
+
+		/// <summary>While the list is open the wheel scrolls its rows (and leaves it open).</summary>
+		protected override void WndProc(ref System.Windows.Forms.Message m)
+		{
+			if (!WheelsList(m, this.list, this.RowListShown))
+				base.WndProc(ref m);
 		}
 
 		public event InitializeLayoutEventHandler InitializeLayout;

@@ -335,6 +335,13 @@ namespace Infragistics.Win.UltraWinGrid
 					this.ShowList();
 			}
 
+			/// <summary>While the list is open the wheel scrolls its rows (not the grid behind, whose scroll would end the edit and close the list).</summary>
+			protected override void WndProc(ref System.Windows.Forms.Message m)
+			{
+				if (!UltraCombo.WheelsList(m, this.list, this.ListShown))
+					base.WndProc(ref m);
+			}
+
 			bool System.Windows.Forms.IMessageFilter.PreFilterMessage(ref System.Windows.Forms.Message m)
 			{
 				if (this.ListShown && UltraCombo.PressedElsewhere(ref m, this, this.list))

@@ -1,7 +1,9 @@
 // Stand-in for the vendor control library (not its code): the summary dialog a header's summary button opens (the rest of the grid
-// is in UltraGrid.cs). It lists a check box per summary type that fits the column's data type (Sum and Average for numbers only),
-// checked where the band has that summary of the column; OK adds the checked ones, removes the unchecked ones and raises
-// AfterSummaryDialog.
+// is in UltraGrid.cs). It lists a check box per summary type the column's AllowRowSummaries allows (True and SingleSummary: every
+// type; BasedOnDataType and SingleSummaryBasedOnDataType: those that fit the data type, Sum and Average for numbers only), checked
+// where the band has that summary of the column; under the SingleSummary choices only one is checked and checking one clears the
+// others. OK adds the checked ones, removes the unchecked ones (with one kept, also the column's summaries of types not listed) and
+// raises AfterSummaryDialog.
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -15,7 +17,10 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			Type type = System.Nullable.GetUnderlyingType(column.DataType ?? typeof(string)) ?? column.DataType ?? typeof(string);
 			bool numeric = type.IsPrimitive && type != typeof(bool) && type != typeof(char) || type == typeof(decimal);
-			List<SummaryType> types = numeric ? new List<SummaryType> { SummaryType.Average, SummaryType.Count, SummaryType.Maximum, SummaryType.Minimum, SummaryType.Sum }
+			AllowRowSummaries allow = this.RowSummariesAllowed(column);
+			bool single = allow == AllowRowSummaries.SingleSummary || allow == AllowRowSummaries.SingleSummaryBasedOnDataType;
+			bool byDataType = allow == AllowRowSummaries.BasedOnDataType || allow == AllowRowSummaries.SingleSummaryBasedOnDataType;
+			List<SummaryType> types = numeric || !byDataType ? new List<SummaryType> { SummaryType.Average, SummaryType.Count, SummaryType.Maximum, SummaryType.Minimum, SummaryType.Sum }
 				: new List<SummaryType> { SummaryType.Count, SummaryType.Maximum, SummaryType.Minimum };
 			bool changed = false;
 			using (Form dialog = new Form { Text = "Select Summaries", FormBorderStyle = FormBorderStyle.FixedDialog, ShowInTaskbar = false, StartPosition = FormStartPosition.CenterParent, ClientSize = new System.Drawing.Size(220, 40 + 24 * types.Count) })
@@ -24,6 +29,12 @@ namespace Infragistics.Win.UltraWinGrid
 				foreach (SummaryType summaryType in types)
 				{
 					CheckBox box = new CheckBox { Text = summaryType.ToString(), Tag = summaryType, Left = 12, Top = 8 + 24 * boxes.Count, Width = 190 };
+					if (single)
+						box.CheckedChanged += (sender, e) =>
+						{
+							if (((CheckBox)sender).Checked)
+								boxes.Where(other => other != sender).ToList().ForEach(other => other.Checked = false);
+						};
 					box.Checked = column.Band.Summaries.Any(s => s.SourceColumn == column && s.SummaryType == summaryType);
 					boxes.Add(box);
 					dialog.Controls.Add(box);
@@ -44,6 +55,13 @@ namespace Infragistics.Win.UltraWinGrid
 						existing.ForEach(column.Band.Summaries.Remove);
 					else
 						continue;
+					changed = true;
+				}
+				// One summary kept: the column's summaries of the types its data type leaves out of the dialog go too.
+				List<SummarySettings> others = column.Band.Summaries.Where(s => s.SourceColumn == column && !types.Contains(s.SummaryType) && s.SummaryType != SummaryType.Formula && s.SummaryType != SummaryType.Custom).ToList();
+				if (single && boxes.Any(box => box.Checked) && others.Count > 0)
+				{
+					others.ForEach(column.Band.Summaries.Remove);
 					changed = true;
 				}
 			}

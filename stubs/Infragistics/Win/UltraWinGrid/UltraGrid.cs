@@ -154,11 +154,17 @@ namespace Infragistics.Win.UltraWinGrid
 		private Infragistics.Win.UltraWinCalcManager.UltraCalcManager calcManager;
 		public bool SupportThemes { get; set; } = true;
 
-		/// <summary>Where the column, else its band, else the layout allows row summaries (of any kind, or by its data type), its header shows a summary button at its right end.</summary>
+		/// <summary>The column's AllowRowSummaries, else its band's override's, else the layout's (Default where none is set).</summary>
+		private AllowRowSummaries RowSummariesAllowed(UltraGridColumn column)
+		{
+			return column.AllowRowSummaries != AllowRowSummaries.Default ? column.AllowRowSummaries
+				: column.Band.Override.AllowRowSummaries != AllowRowSummaries.Default ? column.Band.Override.AllowRowSummaries : this.displayLayout.Override.AllowRowSummaries;
+		}
+
+		/// <summary>Where the column, else its band, else the layout allows row summaries (of any kind, or by its data type, several or one), its header shows a summary button at its right end.</summary>
 		private bool AllowsRowSummaries(UltraGridColumn column)
 		{
-			AllowRowSummaries allow = column.AllowRowSummaries != AllowRowSummaries.Default ? column.AllowRowSummaries
-				: column.Band.Override.AllowRowSummaries != AllowRowSummaries.Default ? column.Band.Override.AllowRowSummaries : this.displayLayout.Override.AllowRowSummaries;
+			AllowRowSummaries allow = this.RowSummariesAllowed(column);
 			return allow != AllowRowSummaries.Default && allow != AllowRowSummaries.False;
 		}
 

@@ -34,6 +34,30 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>The group's key with its parent groups' (to keep a group's expansion when the rows are grouped again).</summary>
 		private string path;
 
+		/// <summary>The group's column caption and value, which its description shows before the count of its rows.</summary>
+		private string heading;
+
+		/// <summary>The description as the grouping wrote it (while the row keeps it, the count in it follows the filters).</summary>
+		private string written;
+
+		/// <summary>"Caption : value (n items)", n being the group's rows that the filters leave shown, counted anew as they change; else the text the code set.</summary>
+		public override string Description
+		{
+			get
+			{
+				string description = base.Description;
+				if (this.heading == null || this.Rows == null || description != this.written)
+					return description;
+				return CountedDescription(this.heading, this.Rows.DataRows().Count(r => !r.HiddenResolved));
+			}
+			set { base.Description = value; }
+		}
+
+		private static string CountedDescription(string heading, int count)
+		{
+			return string.Format(CultureInfo.CurrentCulture, "{0} ({1} {2})", heading, count, count == 1 ? "item" : "items");
+		}
+
 		/// <summary>Whether every row of the group is hidden (a filter left them all out).</summary>
 		internal bool HasNoShownRows
 		{
@@ -112,8 +136,9 @@ namespace Infragistics.Win.UltraWinGrid
 				row.ParentCollection = parent;
 				row.Column = column;
 				row.path = parentPath + "/" + column.Key + "=" + key;
-				int count = groups[key].Count;
-				row.Description = string.Format(CultureInfo.CurrentCulture, "{0} : {1} ({2} {3})", column.Header.Caption, shown[key], count, count == 1 ? "item" : "items");
+				row.heading = string.Format(CultureInfo.CurrentCulture, "{0} : {1}", column.Header.Caption, shown[key]);
+				row.written = CountedDescription(row.heading, groups[key].Count);
+				row.Description = row.written;
 				bool wasExpanded;
 				row.SetExpanded(expanded.TryGetValue(row.path, out wasExpanded) ? wasExpanded : initial == GroupByRowInitialExpansionState.Expanded);
 				row.Rows = new RowsCollection(row, source, groups[key], level + 1);

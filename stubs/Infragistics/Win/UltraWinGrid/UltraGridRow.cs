@@ -337,7 +337,8 @@ namespace Infragistics.Win.UltraWinGrid
 
 		public int Height { get; set; } = 20;
 		public Activation Activation { get; set; }
-		public string Description { get; set; }
+		/// <summary>The row's description (a group-by row's says how many of its rows are shown).</summary>
+		public virtual string Description { get; set; }
 		/// <summary>The appearance of the row's cells (made on first use).</summary>
 		public Appearance CellAppearance { get { return this.cellAppearance ?? (this.cellAppearance = new Appearance()); } set { this.cellAppearance = value; } }
 		private Appearance cellAppearance;

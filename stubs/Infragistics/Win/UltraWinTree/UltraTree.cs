@@ -91,6 +91,8 @@ namespace Infragistics.Win.UltraWinTree
 				this.boundManager.ItemChanged -= this.OnBoundListReplaced;
 				this.boundManager.ListChanged -= this.OnBoundListReplaced;
 			}
+			if (this.boundList is System.ComponentModel.IBindingList)
+				((System.ComponentModel.IBindingList)this.boundList).ListChanged -= this.OnBoundListReplaced;
 			base.Dispose(disposing);
 		}
 
@@ -289,6 +291,8 @@ namespace Infragistics.Win.UltraWinTree
 				this.boundManager.ListChanged -= this.OnBoundListReplaced;
 				this.boundManager = null;
 			}
+			if (this.boundList is System.ComponentModel.IBindingList)
+				((System.ComponentModel.IBindingList)this.boundList).ListChanged -= this.OnBoundListReplaced;
 			if (member.IndexOf('.') > 0)
 			{
 				// A path of relations ("Ports.Flights.Passengers") binds the list of the form's currency manager for it, which
@@ -312,6 +316,9 @@ namespace Infragistics.Win.UltraWinTree
 					// A member the source doesn't have binds nothing.
 					list = null;
 				}
+				// A change of one of the list's items refreshes its nodes (OnBoundListReplaced).
+				if (list is System.ComponentModel.IBindingList)
+					((System.ComponentModel.IBindingList)list).ListChanged += this.OnBoundListReplaced;
 			}
 			this.boundMember = member;
 			this.boundList = list;
@@ -320,11 +327,50 @@ namespace Infragistics.Win.UltraWinTree
 			this.Invalidate();
 		}
 
-		/// <summary>The bound currency manager's list was replaced (its parents moved): the nodes are made again.</summary>
+		/// <summary>The bound currency manager's list was replaced (its parents moved): the nodes are made again. One item of the
+		/// bound list changed: its nodes are refreshed (RefreshDataNode), the other nodes, the active node and the expansion stay.</summary>
 		private void OnBoundListReplaced(object sender, EventArgs e)
 		{
 			if (this.boundManager != null && this.boundManager.List != this.boundList)
 				this.BindData();
+			else if (e is System.ComponentModel.ListChangedEventArgs && ((System.ComponentModel.ListChangedEventArgs)e).ListChangedType == System.ComponentModel.ListChangedType.ItemChanged)
+			{
+				int index = ((System.ComponentModel.ListChangedEventArgs)e).NewIndex;
+				object item = this.boundList != null && index >= 0 && index < this.boundList.Count ? this.boundList[index] : null;
+				System.Data.DataRowView rowView = item as System.Data.DataRowView;
+				if (item != null && this.refreshingNode == null)
+					foreach (UltraTreeNode node in this.AllNodes())
+						if (!node.IsBandNode && node.ListObject != null && (node.ListObject == item || (rowView != null && node.ListObject is System.Data.DataRowView && ((System.Data.DataRowView)node.ListObject).Row == rowView.Row)))
+							this.RefreshDataNode(node);
+			}
+		}
+
+		/// <summary>The node being refreshed: a change its InitializeDataNode handler makes to the item refreshes it no more.</summary>
+		private UltraTreeNode refreshingNode;
+
+		/// <summary>The node's cells take its item's values again, InitializeDataNode comes for it with Reinitialize true, and its text is its text column's cell as shown.</summary>
+		private void RefreshDataNode(UltraTreeNode node)
+		{
+			UltraTreeColumnSet columnSet = node.ParentNodesCollection != null ? node.ParentNodesCollection.ColumnSetResolved : null;
+			if (columnSet == null)
+				return;
+			this.refreshingNode = node;
+			try
+			{
+				foreach (System.ComponentModel.PropertyDescriptor field in System.ComponentModel.TypeDescriptor.GetProperties(node.ListObject))
+				{
+					UltraTreeNodeColumn column = columnSet.Columns[field.Name];
+					if (column != null && !IsChapteredColumn(column))
+						node.SetCellValue(column, field.GetValue(node.ListObject));
+				}
+				if (this.InitializeDataNode != null)
+					this.InitializeDataNode(this, new InitializeDataNodeEventArgs(node, true));
+				node.Text = node.TextColumn != null ? GetCellText(node, node.TextColumn) : node.ListObject.ToString();
+			}
+			finally
+			{
+				this.refreshingNode = null;
+			}
 		}
 
 		/// <summary>The item's position in the list; a data row's view is found by its row (another view of the same table holds other view objects).</summary>

@@ -84,7 +84,7 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 				{
 					if (this.startNumber)
 						this.Text = key == "." ? "0." : key;
-					else if (key != "." || !this.Text.Contains("."))
+					else if (key == "." ? !this.Text.Contains(".") : Holds(this.Text + key))
 						this.Text += key;
 					this.startNumber = false;
 				}
@@ -132,6 +132,18 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 				this.pressing = false;
 			}
 			this.OnAfterButtonClicked(new CalculatorButtonEventArgs(new CalculatorButton(0) { Key = key, Text = key }));
+		}
+
+		/// <summary>The longest number the calculator holds: 28 digits after the point and no more digits in all than this one has.</summary>
+		private const string LargestNumber = "79228162514264337593543950335";
+
+		/// <summary>Whether the calculator holds the typed number exactly (a digit past that is not taken, so no number reads as 0).</summary>
+		private static bool Holds(string typed)
+		{
+			int point = typed.IndexOf('.');
+			string digits = typed.TrimStart('-').Replace(".", string.Empty).TrimStart('0');
+			return (point < 0 || typed.Length - point - 1 <= 28)
+				&& (digits.Length < LargestNumber.Length || (digits.Length == LargestNumber.Length && string.CompareOrdinal(digits, LargestNumber) <= 0));
 		}
 
 		/// <summary>A display set from outside starts a new calculation from it.</summary>
