@@ -108,20 +108,14 @@ namespace Infragistics.Win.UltraWinGrid
 
 		/// <summary>
 		/// Whether the message is a turn of the mouse wheel that the open list takes: the wheel goes to the focused owner (and on to the
-		/// controls holding it, such as the grid behind), so the owner hands it to the list, whose scroll bar moves 3 rows a notch.
+		/// controls holding it, such as the grid behind), so the owner hands it to the list, which scrolls its rows as under the pointer.
 		/// </summary>
 		internal static bool WheelsList(System.Windows.Forms.Message m, UltraGrid list, bool listShown)
 		{
 			const int MouseWheel = 0x20A;
 			if (m.Msg != MouseWheel || !listShown)
 				return false;
-			int delta = (short)(((long)m.WParam >> 16) & 0xFFFF);
-			System.Windows.Forms.VScrollBar bar = System.Linq.Enumerable.FirstOrDefault(System.Linq.Enumerable.OfType<System.Windows.Forms.VScrollBar>(list.Controls), b => b.Visible);
-			if (bar == null || delta == 0)
-				return true;
-			// The bar never moves against the wheel (the grid shows the last rows whole, a little past the bar's last page).
-			int step = bar.Value - Math.Sign(delta) * 3 * bar.SmallChange;
-			bar.Value = delta < 0 ? Math.Max(bar.Value, Math.Min(bar.Maximum - bar.LargeChange + 1, step)) : Math.Min(bar.Value, Math.Max(bar.Minimum, step));
+			list.TurnWheel((short)(((long)m.WParam >> 16) & 0xFFFF));
 			return true;
 		}
 

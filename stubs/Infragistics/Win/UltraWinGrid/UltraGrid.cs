@@ -2146,6 +2146,12 @@ namespace Infragistics.Win.UltraWinGrid
 			base.OnMouseDown(e);
 		}
 
+		/// <summary>A wheel turn handed on by the control that has the wheel (an open list's owner) scrolls the rows as one over the grid does.</summary>
+		internal void TurnWheel(int delta)
+		{
+			this.OnMouseWheel(new MouseEventArgs(MouseButtons.None, 0, 0, 0, delta));
+		}
+
 		protected override void OnMouseWheel(MouseEventArgs e)
 		{
 			this.EndCellEdit(true);

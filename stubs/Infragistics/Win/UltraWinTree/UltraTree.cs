@@ -357,12 +357,7 @@ namespace Infragistics.Win.UltraWinTree
 			this.refreshingNode = node;
 			try
 			{
-				foreach (System.ComponentModel.PropertyDescriptor field in System.ComponentModel.TypeDescriptor.GetProperties(node.ListObject))
-				{
-					UltraTreeNodeColumn column = columnSet.Columns[field.Name];
-					if (column != null && !IsChapteredColumn(column))
-						node.SetCellValue(column, field.GetValue(node.ListObject));
-				}
+				SetCells(node, columnSet, System.ComponentModel.TypeDescriptor.GetProperties(node.ListObject), node.ListObject);
 				if (this.InitializeDataNode != null)
 					this.InitializeDataNode(this, new InitializeDataNodeEventArgs(node, true));
 				node.Text = node.TextColumn != null ? GetCellText(node, node.TextColumn) : node.ListObject.ToString();
@@ -429,6 +424,17 @@ namespace Infragistics.Win.UltraWinTree
 		/// <summary>The column sets made for the bands while binding, by band name: each band's nodes collections share one.</summary>
 		private readonly Dictionary<string, UltraTreeColumnSet> generatedColumnSets = new Dictionary<string, UltraTreeColumnSet>();
 
+		/// <summary>Each of the item's fields that has a column of the set (no child list's) gives the node's cell its value.</summary>
+		private static void SetCells(UltraTreeNode node, UltraTreeColumnSet columnSet, System.ComponentModel.PropertyDescriptorCollection fields, object item)
+		{
+			foreach (System.ComponentModel.PropertyDescriptor field in fields)
+			{
+				UltraTreeNodeColumn column = columnSet.Columns[field.Name];
+				if (column != null && !IsChapteredColumn(column))
+					node.SetCellValue(column, field.GetValue(item));
+			}
+		}
+
 		/// <summary>Fills the nodes from the list (named bandName): a column set of the items' fields is made once a band (ColumnSetGenerated), then BeforeDataNodesCollectionPopulated, a node per item with its cells (InitializeDataNode), its child nodes from the item's list fields, then AfterDataNodesCollectionPopulated.</summary>
 		private void AddDataNodes(TreeNodesCollection nodes, System.Collections.IList list, string bandName)
 		{
@@ -462,12 +468,7 @@ namespace Infragistics.Win.UltraWinTree
 				node.ListObject = item;
 				node.BandName = bandName;
 				node.TextColumn = textColumn;
-				foreach (System.ComponentModel.PropertyDescriptor field in fields)
-				{
-					UltraTreeNodeColumn column = columnSet.Columns[field.Name];
-					if (column != null && !IsChapteredColumn(column))
-						node.SetCellValue(column, field.GetValue(item));
-				}
+				SetCells(node, columnSet, fields, item);
 				// The text is the text column's cell as shown (formatted, a value list's text for its value); a sorted level
 				// takes the node at its place by the cell's value.
 				node.Text = textField != null ? GetCellText(node, textColumn) : item == null ? string.Empty : item.ToString();
