@@ -305,19 +305,19 @@ Partial Public Class Form1
 		' Any other value leaves the resolution scale unchanged.
 		Select Case ultraComboTileResolution.SelectedItem.DataValue.ToString()
 			Case "80"
-				UltraLiveTileView1.ResolutionScale = Infragistics.Win.UltraWinLiveTileView.ResolutionScale.Percent80
+				UltraLiveTileView1.ResolutionScale = Infragistics.Win.UltraWinLiveTileView.ResolutionScale.Scale80Percent
 
 				Exit Select
 			Case "100"
-				UltraLiveTileView1.ResolutionScale = Infragistics.Win.UltraWinLiveTileView.ResolutionScale.Percent100
+				UltraLiveTileView1.ResolutionScale = Infragistics.Win.UltraWinLiveTileView.ResolutionScale.Scale100Percent
 
 				Exit Select
 			Case "140"
-				UltraLiveTileView1.ResolutionScale = Infragistics.Win.UltraWinLiveTileView.ResolutionScale.Percent140
+				UltraLiveTileView1.ResolutionScale = Infragistics.Win.UltraWinLiveTileView.ResolutionScale.Scale140Percent
 
 				Exit Select
 			Case "180"
-				UltraLiveTileView1.ResolutionScale = Infragistics.Win.UltraWinLiveTileView.ResolutionScale.Percent180
+				UltraLiveTileView1.ResolutionScale = Infragistics.Win.UltraWinLiveTileView.ResolutionScale.Scale180Percent
 
 				Exit Select
 		End Select

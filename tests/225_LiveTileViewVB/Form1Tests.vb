@@ -45,7 +45,7 @@ Public Class Form1Tests
         Assert.Equal("Tile Samples", Samples.Text)
         Assert.Equal({"Google Chrome", "Firefox", "Internet Explorer", "Photos", "Tile Samples_Large_5", "Tile Samples_Medium_6", "LT_Wide_Image_Collection", "Tile Samples_Wide_8"},
                      Samples.Tiles.Select(Function(t) t.Key).ToArray())
-        Assert.Equal(ResolutionScale.Percent100, form.UltraLiveTileView1.ResolutionScale)
+        Assert.Equal(ResolutionScale.Scale100Percent, form.UltraLiveTileView1.ResolutionScale)
         Assert.Equal("1", form.lblGroupCount.Text)
         Assert.False(form.btnBackToTileView.Enabled)
         Dim wide = DirectCast(Samples.Tiles("LT_Wide_Image_Collection"), LiveTile)
@@ -100,10 +100,10 @@ Public Class Form1Tests
     <Fact>
     Public Sub ResolutionList_SetsTheResolutionScale_AndSizesTheTiles()
         form.ultraComboTileResolution.Value = "180"
-        Assert.Equal(ResolutionScale.Percent180, form.UltraLiveTileView1.ResolutionScale)
+        Assert.Equal(ResolutionScale.Scale180Percent, form.UltraLiveTileView1.ResolutionScale)
         Assert.Equal(New Size(270, 270), TileRect(Samples.Tiles("Google Chrome")).Size)
         form.ultraComboTileResolution.Value = "80"
-        Assert.Equal(ResolutionScale.Percent80, form.UltraLiveTileView1.ResolutionScale)
+        Assert.Equal(ResolutionScale.Scale80Percent, form.UltraLiveTileView1.ResolutionScale)
         Assert.Equal(New Size(248, 120), TileRect(Samples.Tiles("Tile Samples_Wide_8")).Size)
     End Sub
 

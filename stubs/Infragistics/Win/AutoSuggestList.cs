@@ -124,6 +124,15 @@ namespace Infragistics.Win
 			return false;
 		}
 
+		/// <summary>A wheel turn while the list shows scrolls its items (false where it isn't shown).</summary>
+		public bool Wheel(int delta)
+		{
+			if (!this.IsShown)
+				return false;
+			this.list.TopIndex = Math.Max(0, this.list.TopIndex - delta / 120 * SystemInformation.MouseWheelScrollLines);
+			return true;
+		}
+
 		public void Close()
 		{
 			if (this.list != null)

@@ -22,8 +22,9 @@ namespace Infragistics.Win.UltraWinEditors
 			this.repeat.Tick += this.Repeat;
 			this.Width = 16;
 			this.Cursor = Cursors.Default;
-			// Part of its editor: Tab passes it by and leaves the editor.
+			// Part of its editor: Tab passes it by and leaves the editor, and a press leaves the keyboard in the editor (bringing it there first where it is elsewhere).
 			this.TabStop = false;
+			this.SetStyle(ControlStyles.Selectable, false);
 		}
 
 		/// <summary>Shows the owner's spin buttons at its left or right edge, on the right before a space kept there (a drop-down arrow); shown: false takes them away; spin gets +1 or -1; settings (may be null) say whether holding a button speeds up.</summary>
@@ -116,6 +117,8 @@ namespace Infragistics.Win.UltraWinEditors
 			base.OnMouseDown(e);
 			if (e.Button != MouseButtons.Left)
 				return;
+			if (!this.Parent.ContainsFocus)
+				this.Parent.Focus();
 			this.direction = e.Y < this.Height / 2 ? 1 : -1;
 			this.heldSince = DateTime.Now;
 			this.spin(this.direction);

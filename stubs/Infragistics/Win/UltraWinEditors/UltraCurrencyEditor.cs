@@ -51,14 +51,13 @@ namespace Infragistics.Win.UltraWinEditors
 		public decimal SpinIncrement { get; set; }
 
 		/// <summary>
-		/// One spin step (direction +1 up, -1 down) of SpinIncrement (1 while unset) from the amount shown; past MaxValue it wraps to
-		/// MinValue with SpinWrap, else stops there, and the same below MinValue (limits apply once MinValue is below MaxValue).
+		/// One spin step (direction +1 up, -1 down) of SpinIncrement (1 while unset) from the typed amount, taken first as leaving takes
+		/// it (TakeTypedAmount); past MaxValue it wraps to MinValue with SpinWrap, else stops there, and the same below MinValue (limits
+		/// apply once MinValue is below MaxValue).
 		/// </summary>
 		private void Spin(int direction)
 		{
-			decimal shown;
-			if (decimal.TryParse(this.Text, System.Globalization.NumberStyles.Currency, System.Globalization.CultureInfo.CurrentCulture, out shown))
-				this.value = shown;
+			this.TakeTypedAmount();
 			decimal next = this.value + direction * (this.SpinIncrement != 0m ? this.SpinIncrement : 1m);
 			if (this.MinValue < this.MaxValue && next > this.MaxValue)
 				next = this.SpinWrap ? this.MinValue : this.MaxValue;

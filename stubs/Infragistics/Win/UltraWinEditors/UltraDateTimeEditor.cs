@@ -204,11 +204,12 @@ namespace Infragistics.Win.UltraWinEditors
 			this.Value = date;
 		}
 
-		/// <summary>The Up and Down keys spin the date like the spin buttons; Enter first takes the date part being typed.</summary>
+		/// <summary>The Up and Down keys spin the date like the spin buttons; they, and Enter, first take the date part being typed.</summary>
 		protected override void OnKeyDown(KeyEventArgs e)
 		{
 			if (e.KeyCode == Keys.Up || e.KeyCode == Keys.Down)
 			{
+				this.CallPicker("EndDateEdit", true);
 				this.Spin(e.KeyCode == Keys.Up ? 1 : -1);
 				e.Handled = true;
 				return;

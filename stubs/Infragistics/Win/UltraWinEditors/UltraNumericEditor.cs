@@ -117,16 +117,27 @@ namespace Infragistics.Win.UltraWinEditors
 			base.OnLeave(e);
 		}
 
-		/// <summary>A spin step up: past MaxValue it wraps to MinValue where the editor wraps (Wraps), else stops at MaxValue.</summary>
+		/// <summary>A press on the arrows (Mono's take no focus and give it to no one) brings the keyboard into the editor where it is elsewhere.</summary>
+		private void FocusOnPress()
+		{
+			if (Control.MouseButtons == MouseButtons.Left && !this.ContainsFocus)
+				this.Focus();
+		}
+
+		/// <summary>A spin step up from the typed number, taken first as leaving takes it: past MaxValue it wraps to MinValue where the editor wraps (Wraps), else stops at MaxValue.</summary>
 		public override void UpButton()
 		{
+			this.FocusOnPress();
+			this.ValidateEditText();
 			decimal next = base.Value + this.Increment * this.SpinSteps();
 			this.Value = next <= this.maxValue ? next : this.Wraps ? this.minValue : this.maxValue;
 		}
 
-		/// <summary>A spin step down: below MinValue it wraps to MaxValue where the editor wraps (Wraps), else stops at MinValue.</summary>
+		/// <summary>A spin step down from the typed number, taken first as leaving takes it: below MinValue it wraps to MaxValue where the editor wraps (Wraps), else stops at MinValue.</summary>
 		public override void DownButton()
 		{
+			this.FocusOnPress();
+			this.ValidateEditText();
 			decimal next = base.Value - this.Increment * this.SpinSteps();
 			this.Value = next >= this.minValue ? next : this.Wraps ? this.maxValue : this.minValue;
 		}

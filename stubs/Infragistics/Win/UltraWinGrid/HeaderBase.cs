@@ -22,7 +22,9 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 		}
 
-		public string Caption { get; set; }
+		/// <summary>The header's text; a change draws the grid again.</summary>
+		public string Caption { get { return this.caption; } set { this.caption = value; if (this.Band != null) this.Band.InvalidateGrid(); } }
+		private string caption;
 
 		/// <summary>The column of a column header (null for other headers).</summary>
 		public UltraGridColumn Column

@@ -27,7 +27,7 @@ namespace Infragistics.Win.UltraWinGrid
 				this.Invalidate();
 		}
 
-		/// <summary>Paints the grid (PaintFaded) on one layout of the lines, as a press does, unless the paint asks for another redraw.</summary>
+		/// <summary>Paints the grid (PaintFaded), and the bar of a column being sized, on one layout of the lines, as a press does, unless the paint asks for another redraw.</summary>
 		protected override void OnPaint(PaintEventArgs e)
 		{
 			bool held = this.holdsLines;
@@ -35,6 +35,7 @@ namespace Infragistics.Win.UltraWinGrid
 			try
 			{
 				this.PaintFaded(e);
+				this.DrawSizingBar(e.Graphics);
 			}
 			finally
 			{

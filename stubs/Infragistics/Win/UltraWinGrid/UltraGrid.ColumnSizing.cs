@@ -1,8 +1,8 @@
 // Stand-in for the vendor control library (not its code): sizing columns by dragging a header's right edge (the rest of the grid
 // is in UltraGrid.cs). Where the band's (else the layout's) AllowColSizing isn't None and the column's width isn't locked, the
-// mouse over a header's right edge (or a cell's right border, as the ColumnSizingArea says) shows the sizing cursor, and a left press there drags the edge: the column takes the width the
-// mouse gives it (within its MinWidth and MaxWidth, at least one pixel) while the other columns keep theirs; AfterColPosChanged
-// follows the drag.
+// mouse over a header's right edge (or a cell's right border, as the ColumnSizingArea says) shows the sizing cursor, and a left press there drags the edge: a vertical bar
+// follows the mouse over the grid, and on release the column takes the width the mouse gives it (within its MinWidth and MaxWidth,
+// at least one pixel) while the other columns keep theirs; AfterColPosChanged follows the release.
 using System;
 using System.Collections.Generic;
 using System.Drawing;
@@ -15,6 +15,8 @@ namespace Infragistics.Win.UltraWinGrid
 		private UltraGridColumn sizingColumn;
 		private int sizingStartX;
 		private int sizingStartWidth;
+		/// <summary>Where the bar that a drag shows stands (the column's right edge at the width the mouse gives it).</summary>
+		private int sizingBarX;
 
 		private void HookColumnSizing()
 		{
@@ -65,6 +67,7 @@ namespace Infragistics.Win.UltraWinGrid
 			this.sizingColumn = column;
 			this.sizingStartX = point.X;
 			this.sizingStartWidth = column.Width;
+			this.MoveSizingBar(point.X);
 			this.Capture = true;
 			this.Cursor = Cursors.SizeWE;
 			return true;
@@ -74,27 +77,47 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			if (this.sizingColumn != null)
 			{
-				int width = Math.Max(Math.Max(1, this.sizingColumn.MinWidth), this.sizingStartWidth + e.X - this.sizingStartX);
-				if (this.sizingColumn.MaxWidth > 0)
-					width = Math.Min(width, this.sizingColumn.MaxWidth);
-				if (width != this.sizingColumn.Width)
-				{
-					this.sizingColumn.Width = width;
-					this.Invalidate();
-				}
+				this.MoveSizingBar(this.sizingStartX + this.SizingWidth(e.X) - this.sizingStartWidth);
 				return;
 			}
 			if (e.Button == MouseButtons.None)
 				this.FollowSizingCursor(this.SizableColumnAt(e.Location) != null, Cursors.SizeWE);
 		}
 
+		/// <summary>The width the drag gives the column with the mouse at x (within its MinWidth and MaxWidth, at least one pixel).</summary>
+		private int SizingWidth(int x)
+		{
+			int width = Math.Max(Math.Max(1, this.sizingColumn.MinWidth), this.sizingStartWidth + x - this.sizingStartX);
+			return this.sizingColumn.MaxWidth > 0 ? Math.Min(width, this.sizingColumn.MaxWidth) : width;
+		}
+
+		/// <summary>Moves the drag's bar to x, redrawing where it stood and where it goes.</summary>
+		private void MoveSizingBar(int x)
+		{
+			this.Invalidate(new Rectangle(this.sizingBarX - 1, 0, 2, this.ClientSize.Height));
+			this.sizingBarX = x;
+			this.Invalidate(new Rectangle(x - 1, 0, 2, this.ClientSize.Height));
+		}
+
+		/// <summary>Draws the drag's bar, two pixels wide down the grid, over what the grid drew (OnPaint), while a column is sized.</summary>
+		private void DrawSizingBar(Graphics graphics)
+		{
+			if (this.sizingColumn != null)
+				graphics.FillRectangle(SystemBrushes.ControlDarkDark, this.sizingBarX - 1, 0, 2, this.ClientSize.Height);
+		}
+
 		private void OnColumnSizingMouseUp(object sender, MouseEventArgs e)
 		{
 			if (this.sizingColumn == null)
 				return;
+			UltraGridColumn column = this.sizingColumn;
+			int width = this.SizingWidth(e.X);
 			this.sizingColumn = null;
 			this.Capture = false;
 			this.Cursor = Cursors.Default;
+			column.Width = width;
+			this.SyncUIElement();
+			this.Invalidate();
 			if (this.AfterColPosChanged != null)
 				this.AfterColPosChanged(this, new AfterColPosChangedEventArgs());
 		}

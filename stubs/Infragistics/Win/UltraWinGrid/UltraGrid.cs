@@ -281,10 +281,10 @@ namespace Infragistics.Win.UltraWinGrid
 				AllowAddNew addNew = this.GetAllowAddNew(cell.Row.Band);
 				if (action == UltraGridAction.NextCellByTab && column == lastColumn && cell.Row.ParentCollection != null && cell.Row.ParentCollection.AddRow == cell.Row && addNew != AllowAddNew.No && addNew != AllowAddNew.Yes)
 				{
-					// Tab from the last cell of a row added from the add row commits it and goes on to the add row shown afresh.
+					// Tab from the last cell of a row added from the add row commits it and goes on to the add row shown afresh (a refused commit stays in the cell).
 					cell.Row.HasPendingUpdate = false;
-					cell.Row.Update();
-					target = cell.Row.ParentCollection.TemplateAddRow.Cells[columns[0]];
+					if (cell.Row.Update())
+						target = cell.Row.ParentCollection.TemplateAddRow.Cells[columns[0]];
 				}
 				// Tab from the last cell of the last row goes on to the add row (of rows that aren't a group's).
 				else if (action == UltraGridAction.NextCellByTab && column == lastColumn && next == null && cell.Row.ListObject != null && cell.Row.ParentCollection != null && cell.Row.ParentCollection.GroupSource == null && addNew != AllowAddNew.No && addNew != AllowAddNew.Yes)
@@ -1807,6 +1807,15 @@ namespace Infragistics.Win.UltraWinGrid
 						this.DrawCellButton(e.Graphics, editButton, band);
 						TextRenderer.DrawText(e.Graphics, "...", this.Font, editButton, SystemColors.ControlText, flags | TextFormatFlags.HorizontalCenter);
 						cellBounds.Width -= this.LineHeight;
+						textBounds.Width -= this.LineHeight;
+					}
+					// A drop-down cell shows its arrow at its right end in the same way, where a press drops its list.
+					if (!filterRow && HasDropDownButton(bounds.Key) && this.ShowsCellButton(cell))
+					{
+						int arrowWidth = SystemInformation.VerticalScrollBarWidth;
+						ControlPaint.DrawComboButton(e.Graphics, new Rectangle(cellBounds.Right - arrowWidth, cellBounds.Y + 1, arrowWidth - 1, cellBounds.Height - 2), ButtonState.Normal);
+						cellBounds.Width -= arrowWidth;
+						textBounds.Width -= arrowWidth;
 					}
 					// A column's own editor that gives an element of its own draws its cells.
 					if (!filterRow && this.DrawEditorElement(e.Graphics, cell, cellBounds))
@@ -1936,6 +1945,13 @@ namespace Infragistics.Win.UltraWinGrid
 				ControlPaint.DrawButton(graphics, button, ButtonState.Normal);
 			else
 				StyleLook.DrawButton(graphics, button, style, null);
+		}
+
+		/// <summary>Whether the column's cells have a drop-down button: a drop-down style, or a value list in a column of the default style.</summary>
+		private static bool HasDropDownButton(UltraGridColumn column)
+		{
+			return column.Style == ColumnStyle.DropDown || column.Style == ColumnStyle.DropDownList || column.Style == ColumnStyle.DropDownValidate || column.Style == ColumnStyle.DropDownCalendar
+				|| (column.Style == ColumnStyle.Default && column.ValueList != null);
 		}
 
 		/// <summary>Whether the cell shows its button: always, while it or its row is active, or (OnMouseEnter, Default) while the mouse is over it.</summary>
@@ -2154,6 +2170,9 @@ namespace Infragistics.Win.UltraWinGrid
 
 		protected override void OnMouseWheel(MouseEventArgs e)
 		{
+			// The wheel handed on by the edited cell's combo while its list is dropped down has scrolled that list: the edit goes on.
+			if (this.editControl is ComboBox && ((ComboBox)this.editControl).DroppedDown)
+				return;
 			this.EndCellEdit(true);
 			base.OnMouseWheel(e);
 			if (this.ScrollCardAreaAt(e.Location, -Math.Sign(e.Delta)))
@@ -2404,7 +2423,7 @@ namespace Infragistics.Win.UltraWinGrid
 			Control control;
 			if (items != null)
 			{
-				ComboBox combo = !filterCell && cell.Column.ValueList is UltraDropDown ? new UltraDropDown.CellList((UltraDropDown)cell.Column.ValueList) : new ComboBox();
+				ComboBox combo = !filterCell && cell.Column.ValueList is UltraDropDown ? new UltraDropDown.CellList((UltraDropDown)cell.Column.ValueList) : new CellListCombo(delta => this.editAutoSuggest != null && this.editAutoSuggest.Wheel(delta));
 				combo.DropDownStyle = ComboBoxStyle.DropDownList;
 				foreach (ValueListItem item in items)
 					combo.Items.Add(item);

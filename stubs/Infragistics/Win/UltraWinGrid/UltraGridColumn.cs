@@ -150,7 +150,9 @@ namespace Infragistics.Win.UltraWinGrid
 		public DefaultableBoolean FilterClearButtonVisible { get; set; }
 		public FilterOperandStyle FilterOperandStyle { get; set; }
 		public Appearance CellButtonAppearance { get; set; } = new Appearance();
-		public ButtonDisplayStyle ButtonDisplayStyle { get; set; }
+		/// <summary>When the cells show their buttons; a change redraws the grid.</summary>
+		public ButtonDisplayStyle ButtonDisplayStyle { get { return this.buttonDisplayStyle; } set { this.buttonDisplayStyle = value; this.InvalidateGrid(); } }
+		private ButtonDisplayStyle buttonDisplayStyle;
 		/// <summary>Ascending or Descending puts the column among its band's sorted columns (the rows sort by it), None takes it out.</summary>
 		public SortIndicator SortIndicator
 		{
@@ -231,7 +233,9 @@ namespace Infragistics.Win.UltraWinGrid
 		public short ColSpan { get; set; }
 		/// <summary>The spell checker checking the column's cells (null for none).</summary>
 		public Infragistics.Win.UltraWinSpellChecker.UltraSpellChecker SpellChecker { get; set; }
-		public AllowRowSummaries AllowRowSummaries { get; set; }
+		/// <summary>Whether the column's header shows a summary button; a change draws the grid again.</summary>
+		public AllowRowSummaries AllowRowSummaries { get { return this.allowRowSummaries; } set { this.allowRowSummaries = value; this.InvalidateGrid(); } }
+		private AllowRowSummaries allowRowSummaries;
 		/// <summary>The appearances the column's cells take by their values; the grid draws them again when it is set.</summary>
 		public IValueAppearance ValueBasedAppearance
 		{

@@ -116,7 +116,11 @@ namespace Infragistics.Win.UltraWinGrid
 			Dictionary<string, ArrayList> groups = new Dictionary<string, ArrayList>();
 			foreach (object item in items)
 			{
-				UltraGridCell cell = source.FindRow(item).Cells[column];
+				// A row being added through the add row shows in the add row's place and joins its group once it is updated.
+				UltraGridRow itemRow = source.FindRow(item);
+				if (itemRow == source.AddRow)
+					continue;
+				UltraGridCell cell = itemRow.Cells[column];
 				string text;
 				string key = GroupValue(column.GroupByMode, cell.Value, cell.Text, out text);
 				if (!groups.ContainsKey(key))

@@ -226,7 +226,9 @@ namespace Infragistics.Win.UltraWinGrid
 		public FilterOperatorDefaultValue FilterOperatorDefaultValue { get; set; }
 		public SelectType SelectTypeRow { get; set; }
 		public SelectType SelectTypeCol { get; set; }
-		public AllowRowSummaries AllowRowSummaries { get; set; }
+		/// <summary>Whether the headers show a summary button; a change draws the grid again.</summary>
+		public AllowRowSummaries AllowRowSummaries { get { return this.allowRowSummaries; } set { this.allowRowSummaries = value; this.Repaint(); } }
+		private AllowRowSummaries allowRowSummaries;
 		public TipStyle TipStyleCell { get; set; }
 		public RowSizing RowSizing { get; set; }
 		public int RowSizingAutoMaxLines { get; set; }

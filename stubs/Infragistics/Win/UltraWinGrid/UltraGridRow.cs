@@ -129,22 +129,34 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
-		/// <summary>Commits the row's changes to its list object and raises the grid's AfterRowUpdate; a row added from the add row takes its place among the rows.</summary>
+		/// <summary>Commits the row's changes to its list object and raises the grid's AfterRowUpdate; a row added from the add row takes its place among the rows. A commit its list refuses is the grid's data error (false).</summary>
 		public bool Update()
 		{
-			if (this.ParentCollection != null && this.ParentCollection.AddRow == this)
+			bool added = this.ParentCollection != null && this.ParentCollection.AddRow == this;
+			try
 			{
-				this.ParentCollection.AddRow = null;
-				// A row added from the add row is committed to its list.
-				System.ComponentModel.ICancelAddNew addNew = this.ParentCollection.List as System.ComponentModel.ICancelAddNew;
-				if (addNew != null)
-					addNew.EndNew(this.ParentCollection.List.IndexOf(this.ListObject));
-				if (this.Grid != null)
-					this.Grid.Invalidate();
+				if (added)
+				{
+					this.ParentCollection.AddRow = null;
+					// A row added from the add row is committed to its list.
+					System.ComponentModel.ICancelAddNew addNew = this.ParentCollection.List as System.ComponentModel.ICancelAddNew;
+					if (addNew != null)
+						addNew.EndNew(this.ParentCollection.List.IndexOf(this.ListObject));
+					if (this.Grid != null)
+						this.Grid.Invalidate();
+				}
+				System.ComponentModel.IEditableObject editable = this.ListObject as System.ComponentModel.IEditableObject;
+				if (editable != null)
+					editable.EndEdit();
 			}
-			System.ComponentModel.IEditableObject editable = this.ListObject as System.ComponentModel.IEditableObject;
-			if (editable != null)
-				editable.EndEdit();
+			catch (System.Data.DataException exception)
+			{
+				// E.g. a column that allows no nulls left empty: the row keeps what was typed (an added row stays the add row, still new in its list) to be mended and committed again.
+				if (added)
+					this.ParentCollection.AddRow = this;
+				this.Grid.OnDataError(exception);
+				return false;
+			}
 			this.Grid.OnAfterRowUpdate(new RowEventArgs { Row = this });
 			return true;
 		}

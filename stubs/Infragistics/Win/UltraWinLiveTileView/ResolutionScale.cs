@@ -7,9 +7,5 @@ namespace Infragistics.Win.UltraWinLiveTileView
 		Scale100Percent = 1,
 		Scale140Percent = 2,
 		Scale180Percent = 3,
-		Percent80 = Scale80Percent,
-		Percent100 = Scale100Percent,
-		Percent140 = Scale140Percent,
-		Percent180 = Scale180Percent,
 	}
 }
