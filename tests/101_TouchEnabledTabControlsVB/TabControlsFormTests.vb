@@ -123,13 +123,13 @@ Public Class TabControlsFormTests
     <Theory>
     <InlineData("Tab")>
     <InlineData("TabStrip")>
-    Public Sub HeaderCloseButton_ClosesTheSelectedTab(which As String)
+    Public Sub HeaderCloseButton_ClosesNothingWithoutAllowTabClosing(which As String)
         Run(Sub(form)
                 Member(Of UltraComboEditor)(form, "ultraComboEditor_" & which & "_CloseButtons").SelectedIndex = 2
                 Dim tabs = Target(form, which)
                 ClickAt(tabs, tabs.Width - 8, 10)
-                Assert.False(tabs.Tabs(0).Visible)
-                Assert.Same(tabs.Tabs(1), tabs.SelectedTab)
+                Assert.True(tabs.Tabs(0).Visible)
+                Assert.Same(tabs.Tabs(0), tabs.SelectedTab)
             End Sub)
     End Sub
 

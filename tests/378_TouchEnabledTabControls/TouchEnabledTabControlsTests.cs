@@ -170,7 +170,7 @@ namespace TouchEnabledTabControls.Tests
         }
 
         [Fact]
-        public void TabsCloseButtonLocation_PutsACloseButtonOnTheTabs_ThatClosesItsTab()
+        public void TabsCloseButtonLocation_PutsACloseButtonOnTheTabs_ThatClosesNothingWithoutAllowTabClosing()
         {
             this.Member<UltraComboEditor>("cmbCloseButtonStyle").SelectedIndex = 4;
             Assert.Equal(TabCloseButtonLocation.Tabs, this.Tabs.CloseButtonLocation);
@@ -178,8 +178,8 @@ namespace TouchEnabledTabControls.Tests
             int right = TextRenderer.MeasureText(this.Tabs.Tabs[0].Text, this.Tabs.Font).Width + 34;
             int middle = (this.Tabs.SelectedTab.TabPage.Top - 1) / 2;
             typeof(Control).GetMethod("OnMouseDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.Tabs, new object[] { new MouseEventArgs(MouseButtons.Left, 1, right - 11, middle, 0) });
-            Assert.False(this.Tabs.Tabs[0].Visible);
-            Assert.Same(this.Tabs.Tabs[1], this.Tabs.SelectedTab);
+            Assert.True(this.Tabs.Tabs[0].Visible);
+            Assert.Same(this.Tabs.Tabs[0], this.Tabs.SelectedTab);
         }
     }
 }

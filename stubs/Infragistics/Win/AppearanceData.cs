@@ -41,7 +41,8 @@ namespace Infragistics.Win
 
 		public bool HasFontData
 		{
-			get { return this.FontData != null && (!string.IsNullOrEmpty(this.FontData.Name) || this.FontData.SizeInPoints > 0 || this.FontData.Bold == DefaultableBoolean.True); }
+			get { return this.FontData != null && (!string.IsNullOrEmpty(this.FontData.Name) || this.FontData.SizeInPoints > 0 || this.FontData.Bold == DefaultableBoolean.True
+				|| this.FontData.Italic == DefaultableBoolean.True || this.FontData.Underline == DefaultableBoolean.True || this.FontData.Strikeout == DefaultableBoolean.True); }
 		}
 
 		public bool HasPropertyBeenSet(AppearancePropFlags property)
@@ -78,14 +79,12 @@ namespace Infragistics.Win
 			return this.ImageBackground;
 		}
 
-		/// <summary>The base font with the font data's name, size and bold applied; null when none of them changes it.</summary>
+		/// <summary>The base font with the font data's name, size and styles applied; null when the data sets none of them.</summary>
 		public Font CreateFont(Font baseFont)
 		{
 			if (!this.HasFontData || baseFont == null)
 				return null;
-			FontStyle style = this.FontData.Bold == DefaultableBoolean.True ? baseFont.Style | FontStyle.Bold : baseFont.Style;
-			return new Font(string.IsNullOrEmpty(this.FontData.Name) ? baseFont.Name : this.FontData.Name,
-				this.FontData.SizeInPoints > 0 ? this.FontData.SizeInPoints : baseFont.SizeInPoints, style, GraphicsUnit.Point);
+			return AppearancePainting.CreateFont(baseFont, this.FontData) ?? (Font)baseFont.Clone();
 		}
 
 		/// <summary>Takes from the appearance each setting the data does not have yet (the back colour only while flags ask for it).</summary>

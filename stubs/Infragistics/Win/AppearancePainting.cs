@@ -187,16 +187,16 @@ namespace Infragistics.Win
 			}
 		}
 
-		/// <summary>The base font with the font data's name, size, bold, italic, underline and strikeout (or their text forms) applied; null when none changes it.</summary>
+		/// <summary>The base font with the font data's name, size, bold, italic, underline and strikeout applied; null when none changes it.</summary>
 		internal static Font CreateFont(Font baseFont, FontData data)
 		{
 			if (data == null || baseFont == null)
 				return null;
 			FontStyle style = baseFont.Style;
-			style = Apply(style, FontStyle.Bold, data.Bold, data.BoldAsString);
-			style = Apply(style, FontStyle.Italic, data.Italic, data.ItalicAsString);
-			style = Apply(style, FontStyle.Underline, data.Underline, data.UnderlineAsString);
-			style = Apply(style, FontStyle.Strikeout, data.Strikeout, data.StrikeoutAsString);
+			style = Apply(style, FontStyle.Bold, data.Bold);
+			style = Apply(style, FontStyle.Italic, data.Italic);
+			style = Apply(style, FontStyle.Underline, data.Underline);
+			style = Apply(style, FontStyle.Strikeout, data.Strikeout);
 			string name = string.IsNullOrEmpty(data.Name) ? baseFont.Name : data.Name;
 			float size = data.SizeInPoints > 0 ? data.SizeInPoints : baseFont.SizeInPoints;
 			if (name == baseFont.Name && size == baseFont.SizeInPoints && style == baseFont.Style)
@@ -204,10 +204,8 @@ namespace Infragistics.Win
 			return new Font(name, size, style, GraphicsUnit.Point);
 		}
 
-		private static FontStyle Apply(FontStyle style, FontStyle flag, DefaultableBoolean value, string text)
+		private static FontStyle Apply(FontStyle style, FontStyle flag, DefaultableBoolean value)
 		{
-			if (value == DefaultableBoolean.Default && !string.IsNullOrEmpty(text))
-				System.Enum.TryParse(text, true, out value);
 			return value == DefaultableBoolean.True ? style | flag : value == DefaultableBoolean.False ? style & ~flag : style;
 		}
 	}

@@ -26,7 +26,7 @@ namespace Infragistics.Win
 			}
 		}
 
-		/// <summary>Lends the editor the grid's editing box while the grid edits a cell with it (null when the edit ends); the grid stays no host.</summary>
+		/// <summary>Lends the editor a control's editing box (the grid's while it edits a cell with it, null when the edit ends; a combo's own); the lender stays no host.</summary>
 		internal void Lend(System.Windows.Forms.TextBox box)
 		{
 			this.textBox = box;

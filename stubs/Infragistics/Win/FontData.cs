@@ -24,10 +24,12 @@ namespace Infragistics.Win
 			get { return this.sizeInPoints; }
 			set { if (this.sizeInPoints == value) return; this.sizeInPoints = value; if (this.Owner != null) this.Owner.OnChanged(); }
 		}
-		public string BoldAsString { get; set; }
-		public string ItalicAsString { get; set; }
-		public string StrikeoutAsString { get; set; }
-		public string UnderlineAsString { get; set; }
+
+		/// <summary>The styles as text ("True", "False", "Default"), as designers set them: each sets and reads its style below; a text naming none is Default.</summary>
+		public string BoldAsString { get { return this.Bold.ToString(); } set { this.Bold = Parse(value); } }
+		public string ItalicAsString { get { return this.Italic.ToString(); } set { this.Italic = Parse(value); } }
+		public string StrikeoutAsString { get { return this.Strikeout.ToString(); } set { this.Strikeout = Parse(value); } }
+		public string UnderlineAsString { get { return this.Underline.ToString(); } set { this.Underline = Parse(value); } }
 		private DefaultableBoolean bold, italic, underline, strikeout;
 
 		/// <summary>The font's styles; a change draws the owning appearance's control again.</summary>
@@ -43,6 +45,13 @@ namespace Infragistics.Win
 			style = value;
 			if (this.Owner != null)
 				this.Owner.OnChanged();
+		}
+
+		private static DefaultableBoolean Parse(string text)
+		{
+			DefaultableBoolean value;
+			System.Enum.TryParse(text, true, out value);
+			return value;
 		}
 
 		/// <summary>A copy of these settings (used when an appearance is cloned).</summary>

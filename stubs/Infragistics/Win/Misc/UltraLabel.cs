@@ -151,7 +151,7 @@ namespace Infragistics.Win.Misc
 
         private bool LookIsBold
         {
-            get { return this.Look(a => a.FontData.Bold == DefaultableBoolean.True || a.FontData.BoldAsString == "True", bold => bold); }
+            get { return this.Look(a => a.FontData.Bold == DefaultableBoolean.True, bold => bold); }
         }
 
         /// <summary>The appearance's back colour fills the label, blended to BackColor2 in the BackGradientStyle's direction.</summary>

@@ -1838,6 +1838,19 @@ namespace Infragistics.Win.UltraWinGrid
 						TextRenderer.DrawText(e.Graphics, ((int)Math.Round(fraction * 100)) + "%", this.Font, bar, SystemColors.ControlText, flags | TextFormatFlags.HorizontalCenter);
 						continue;
 					}
+					// An image cell shows its picture (scaled down to fit) in the middle of the whole cell, cut where the cell is scrolled partly off.
+					Image picture = cell.Value as Image;
+					if (picture != null && (bounds.Key.Style == ColumnStyle.Image || bounds.Key.Style == ColumnStyle.ImageWithShadow))
+					{
+						Rectangle whole = this.WholeCellBounds(bounds.Key, cellBounds);
+						float scale = Math.Min(1f, Math.Min((float)whole.Width / picture.Width, (float)whole.Height / picture.Height));
+						Size size = new Size((int)(picture.Width * scale), (int)(picture.Height * scale));
+						System.Drawing.Drawing2D.GraphicsState unclipped = e.Graphics.Save();
+						e.Graphics.IntersectClip(cellBounds);
+						e.Graphics.DrawImage(picture, new Rectangle(whole.X + (whole.Width - size.Width) / 2, whole.Y + (whole.Height - size.Height) / 2, size.Width, size.Height));
+						e.Graphics.Restore(unclipped);
+						continue;
+					}
 					// A colour cell shows a swatch of its colour before its text.
 					if (cell.Value is Color)
 					{

@@ -230,7 +230,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public AllowRowSummaries AllowRowSummaries { get { return this.allowRowSummaries; } set { this.allowRowSummaries = value; this.Repaint(); } }
 		private AllowRowSummaries allowRowSummaries;
 		public TipStyle TipStyleCell { get; set; }
-		public RowSizing RowSizing { get; set; }
+		public RowSizing RowSizing { get { return this.rowSizing; } set { this.rowSizing = value; this.Repaint(); } }
+		private RowSizing rowSizing;
 		public int RowSizingAutoMaxLines { get; set; }
 		public HeaderPlacement HeaderPlacement { get { return this.headerPlacement; } set { this.headerPlacement = value; this.Repaint(); } }
 		private HeaderPlacement headerPlacement;

@@ -23,7 +23,19 @@ namespace Infragistics.Win.UltraWinTabControl
 		{
 			get { return this.TabControl == null ? -1 : this.TabControl.Tabs.IndexOf(this); }
 		}
-		public string Text { get; set; }
+		private string text;
+
+		/// <summary>The tab's caption; a change lays its tab control's header out again and draws it.</summary>
+		public string Text
+		{
+			get { return this.text; }
+			set
+			{
+				this.text = value;
+				if (this.TabControl != null)
+					this.TabControl.OnHeaderChanged();
+			}
+		}
 		public UltraTabPageControl TabPage { get; set; }
 		private bool visible = true;
 

@@ -380,7 +380,7 @@ namespace Infragistics.Win.UltraWinTabControl
 			this.OnHeaderChanged();
 		}
 
-		private void OnHeaderChanged()
+		internal void OnHeaderChanged()
 		{
 			// Rows limited by MaxVisibleTabRows show the selected tab's row again.
 			if (this.IsMultiRow && this.MaxVisibleTabRows > 0 && this.selectedTab != null)
@@ -651,9 +651,11 @@ namespace Infragistics.Win.UltraWinTabControl
 			int thumbWidth = this.ScrollTrackExtent > 0 ? this.ScrollTrackExtent : 60;
 			if (this.TabsAtSide)
 				return this.LayOutSideTabs(visible, widths, spacing, buttons, thumbWidth);
-			// A single row keeps the new tab button at its end, the tabs scrolling before it.
+			// A single row keeps the new tab button at its end, the tabs scrolling before it; BeforeFirstTab keeps it at the start of
+			// the (first) row, the tabs beside it.
 			bool newShown = this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Default && this.NewTabButtonLocation != Infragistics.Win.UltraWinTabs.NewTabButtonLocation.Hidden;
-			int newWidth = !this.IsMultiRow && newShown ? HeaderHeight + 2 : 0;
+			bool newFirst = this.NewTabButtonLocation == Infragistics.Win.UltraWinTabs.NewTabButtonLocation.BeforeFirstTab;
+			int newWidth = (!this.IsMultiRow || newFirst) && newShown ? HeaderHeight + 2 : 0;
 			if (!this.IsMultiRow && this.ScrollButtons != Infragistics.Win.UltraWinTabs.TabScrollButtons.None)
 			{
 				if (this.ScrollButtons == Infragistics.Win.UltraWinTabs.TabScrollButtons.Always || total + newWidth > this.ClientSize.Width - buttons.Count * HeaderButtonWidth)
@@ -686,7 +688,12 @@ namespace Infragistics.Win.UltraWinTabControl
 					items.Add(new HeaderItem { Part = HeaderPart.Tab, Tab = visible[i], Bounds = new Rectangle(x, y, this.IsMultiRow ? width : Math.Min(width, area - x), HeaderHeight) });
 					x += width + spacing;
 				}
-				if (newShown && (newWidth > 0 || x + HeaderHeight + 2 <= Math.Max(area, this.IsMultiRow ? this.ClientSize.Width : 0)))
+				if (newFirst)
+				{
+					MoveRight(items, item => newWidth);
+					items.Insert(0, new HeaderItem { Part = HeaderPart.New, Bounds = new Rectangle(0, 0, HeaderHeight, HeaderHeight) });
+				}
+				else if (newShown && (newWidth > 0 || x + HeaderHeight + 2 <= Math.Max(area, this.IsMultiRow ? this.ClientSize.Width : 0)))
 					items.Add(new HeaderItem { Part = HeaderPart.New, Bounds = new Rectangle((newWidth > 0 ? Math.Min(x, area) : x) + 2, y, HeaderHeight, HeaderHeight) });
 				if (this.IsMultiRow && this.MaxVisibleTabRows > 0 && this.ScrollButtons != Infragistics.Win.UltraWinTabs.TabScrollButtons.None && !buttons.Contains(HeaderPart.Previous)
 					&& items.Select(item => item.Bounds.Y).Distinct().Count() > this.MaxVisibleTabRows)
@@ -897,7 +904,7 @@ namespace Infragistics.Win.UltraWinTabControl
 							else
 								textBounds.Width -= CloseGlyphWidth;
 							if (this.HasCloseButton(item))
-								DrawCross(e.Graphics, this.GetTabCloseBounds(bounds), fore);
+								DrawCross(e.Graphics, this.GetTabCloseBounds(bounds), this.AllowTabClosing ? fore : SystemColors.GrayText);
 						}
 						// The tabs' image left of the caption: its current frame (of an animated GIF) through a 32-bit copy, as libgdiplus draws no indexed frame.
 						Image image = this.Appearance.Image as Image;
@@ -935,8 +942,8 @@ namespace Infragistics.Win.UltraWinTabControl
 						ControlPaint.DrawButton(e.Graphics, this.GetThumbBounds(bounds, layout.Count(other => other.Part == HeaderPart.Tab)), ButtonState.Normal);
 						break;
 					case HeaderPart.Close:
-						ControlPaint.DrawButton(e.Graphics, bounds, ButtonState.Normal);
-						DrawCross(e.Graphics, Rectangle.Inflate(bounds, -3, -3), this.ForeColor);
+						ControlPaint.DrawButton(e.Graphics, bounds, this.AllowTabClosing ? ButtonState.Normal : ButtonState.Inactive);
+						DrawCross(e.Graphics, Rectangle.Inflate(bounds, -3, -3), this.AllowTabClosing ? this.ForeColor : SystemColors.GrayText);
 						break;
 					case HeaderPart.TabList:
 						ControlPaint.DrawComboButton(e.Graphics, bounds, ButtonState.Normal);
@@ -1084,10 +1091,10 @@ namespace Infragistics.Win.UltraWinTabControl
 			}
 		}
 
-		/// <summary>Hides the tab (its close button); the next visible tab, else the one before, is selected in its place.</summary>
+		/// <summary>Hides the tab (its close button) where AllowTabClosing lets it (else its close buttons are disabled); the next visible tab, else the one before, is selected in its place.</summary>
 		private void CloseTab(UltraTab tab)
 		{
-			if (tab != null)
+			if (tab != null && this.AllowTabClosing)
 				tab.Visible = false;
 		}
 
@@ -1131,10 +1138,19 @@ namespace Infragistics.Win.UltraWinTabControl
 		}
 
 		public event AfterNewTabButtonClickedEventHandler AfterNewTabButtonClicked;
-		public Infragistics.Win.UltraWinTabs.NewTabButtonLocation NewTabButtonLocation { get; set; }
+		private Infragistics.Win.UltraWinTabs.NewTabButtonLocation newTabButtonLocationValue;
+		public Infragistics.Win.UltraWinTabs.NewTabButtonLocation NewTabButtonLocation
+		{
+			get { return this.newTabButtonLocationValue; }
+			set
+			{
+				this.newTabButtonLocationValue = value;
+				this.OnHeaderChanged();
+			}
+		}
 		private bool allowTabClosing;
 
-		/// <summary>Whether tabs may be closed where the close button location is left at Default (their close buttons then show).</summary>
+		/// <summary>Whether tabs may be closed (else their close buttons are disabled); where the close button location is left at Default, whether they show.</summary>
 		public bool AllowTabClosing
 		{
 			get { return this.allowTabClosing; }
@@ -1177,7 +1193,7 @@ namespace Infragistics.Win.UltraWinTabControl
 			}
 		}
 
-		/// <summary>The new tab button, after the last tab shown, where the location shows one (else empty).</summary>
+		/// <summary>The new tab button, before the first tab or after the last tab shown, where the location shows one (else empty).</summary>
 		private Rectangle NewTabButtonRectangle
 		{
 			get { return this.GetHeaderLayout().Find(item => item.Part == HeaderPart.New).Bounds; }

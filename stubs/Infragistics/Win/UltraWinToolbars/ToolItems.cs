@@ -96,7 +96,11 @@ namespace Infragistics.Win.UltraWinToolbars
 			}
 			else if (tool is PopupMenuTool || tool is ListTool || tool is PopupGalleryTool)
 			{
-				ToolStripDropDownItem dropDown = menuStyle ? (ToolStripDropDownItem)new ToolStripMenuItem(text) : new ToolStripDropDownButton(text);
+				// A Segmented popup menu is a split button: a press on its face does the tool's click, a press on its arrow part drops the menu down.
+				bool segmented = tool is PopupMenuTool && ((PopupMenuTool)tool).DropDownArrowStyle == DropDownArrowStyle.Segmented;
+				ToolStripDropDownItem dropDown = segmented ? new ToolStripSplitButton(text) : menuStyle ? (ToolStripDropDownItem)new ToolStripMenuItem(text) : new ToolStripDropDownButton(text);
+				if (segmented)
+					((ToolStripSplitButton)dropDown).ButtonClick += (sender, e) => manager.ClickTool(tool);
 				if (tool is PopupGalleryTool)
 					dropDown.DropDown = new GalleryDropDownMenu();
 				dropDown.DropDownItems.Add(new ToolStripSeparator());

@@ -99,6 +99,8 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 				{
 					this.calcEditor = new CalcDropDownEditor();
 					this.calcEditor.Host(this, () => this.Value, v => this.Value = v);
+					// It edits in the combo's own text box (Mono's combo holds one), so selecting its text selects the text shown.
+					this.calcEditor.Lend(typeof(ComboBox).GetField("textbox_ctrl", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic)?.GetValue(this) as TextBox);
 				}
 				return this.calcEditor;
 			}
