@@ -166,10 +166,11 @@ namespace Infragistics.Samples
 					RTFDocumentForm DocForm = new RTFDocumentForm();
 					DocForm.MdiParent = this;
 					DocForm.Text = shortFilename;
-					DocForm.RichTextBox1.LoadFile(FileName);
-					
 					DocForm.fullFileName = FileName;
 					DocForm.Show();
+					// Loaded once shown: Mono's rich text box drops the formatting of text loaded before its handle is
+					// made, and laying that text out again on the resize can end the program.
+					DocForm.RichTextBox1.LoadFile(FileName);
 					return DocForm;
 				case ".bmp":
 					WhiteBoardForm WhiteForm = new WhiteBoardForm();

@@ -142,7 +142,9 @@ Public Class CalendarInfoDialog
 #Region "Form Methods"
 
     Private Sub InitializeTreeOwnerList()
-        Dim dialog As MainDialog = CType(MdiParent, MainDialog)
+        ' The MDI parent is this part's MainDialog or 403's C# one; both offer InitializeTreeOwnerList,
+        ' called here late-bound.
+        Dim dialog As Object = MdiParent
         ' Owners are refreshed only when this form is an MDI child of a MainDialog.
         If Not dialog Is Nothing Then
             dialog.InitializeTreeOwnerList(Me.ultraCalendarInfo1)

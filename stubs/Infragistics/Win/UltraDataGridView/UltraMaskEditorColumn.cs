@@ -100,8 +100,10 @@ namespace Infragistics.Win.UltraDataGridView
 				return keyData == Keys.Left ? this.SelectionStart > 0 : keyData == Keys.Right ? this.SelectionStart < this.TextLength : keyData != Keys.Up && keyData != Keys.Down;
 			}
 
+			/// <summary>The masked edit takes the focus, so that typing reaches it (Mono's grid focuses only its own text box).</summary>
 			public void PrepareEditingControlForEdit(bool selectAll)
 			{
+				this.Focus();
 				if (selectAll)
 					this.SelectAll();
 				else

@@ -45,6 +45,28 @@ namespace Infragistics.Win.UltraWinGrid
 			return height;
 		}
 
+		/// <summary>The row's height where the lines were last laid out (laid out now where they weren't yet): a line's, else its own (Row.Height).</summary>
+		internal int ShownRowHeight(UltraGridRow row)
+		{
+			if (this.lineHeight == 0)
+				this.GetLines();
+			int height;
+			return this.rowHeights.TryGetValue(row, out height) ? height : this.lineHeight;
+		}
+
+		/// <summary>Sizes the row to the height as a drag of its bottom edge does under the RowSizing in force (Row.Height).</summary>
+		internal void SizeRow(UltraGridRow row, int height)
+		{
+			RowSizing sizing = this.RowSizingOf(row.Band);
+			if (height == this.ShownRowHeight(row) || sizing == RowSizing.Fixed || sizing == RowSizing.AutoFixed)
+				return;
+			if (sizing == RowSizing.Free || sizing == RowSizing.AutoFree)
+				this.sizedRowHeights[row] = height;
+			else
+				this.sizedBandRowHeights[row.Band] = height;
+			this.Invalidate();
+		}
+
 		/// <summary>The data row whose bottom edge (three pixels either side; its cells' or its preview's) is at the point where the user may size it there (null: none).</summary>
 		private UltraGridRow SizableRowAt(Point point)
 		{

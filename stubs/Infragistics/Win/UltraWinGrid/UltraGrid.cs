@@ -2400,7 +2400,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Puts the cell in edit mode (after BeforeEnterEditMode, which can cancel): a check box cell toggles at once; other cells get an edit control holding the typed text or the value. False when the cell can't be edited.</summary>
 		internal bool BeginCellEdit(UltraGridCell cell, string typed)
 		{
-			if (cell == null || cell.IsInEditMode || cell.Column.Style == ColumnStyle.Button)
+			if (cell == null || cell.IsInEditMode || cell.Column.Style == ColumnStyle.Button || cell.Column.Style == ColumnStyle.Image || cell.Column.Style == ColumnStyle.ImageWithShadow)
 				return false;
 			bool filterCell = IsFilterRow(cell.Row);
 			if (filterCell ? !this.AllowsFiltering(cell.Column) || this.GetFilterOperandStyle(cell.Column) == FilterOperandStyle.None : !cell.CanEnterEditMode || this.IsDisabledByFilter(cell.Row))

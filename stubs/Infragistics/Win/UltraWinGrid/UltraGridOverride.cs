@@ -239,7 +239,8 @@ namespace Infragistics.Win.UltraWinGrid
 		public AllowColMoving AllowColMoving { get; set; }
 		public SupportDataErrorInfo SupportDataErrorInfo { get { return this.supportDataErrorInfo; } set { this.supportDataErrorInfo = value; this.Repaint(); } }
 		private SupportDataErrorInfo supportDataErrorInfo;
-		public int DefaultRowHeight { get; set; }
+		public int DefaultRowHeight { get { return this.defaultRowHeight; } set { this.defaultRowHeight = value; this.Repaint(); } }
+		private int defaultRowHeight;
 		public Appearance RowSelectorHeaderAppearance { get; set; } = new Appearance();
 		/// <summary>Setting it redraws the header over the row selectors.</summary>
 		public RowSelectorHeaderStyle RowSelectorHeaderStyle { get { return this.rowSelectorHeaderStyle; } set { this.rowSelectorHeaderStyle = value; this.Repaint(); } }

@@ -347,7 +347,13 @@ namespace Infragistics.Win.UltraWinGrid
 			get { return this.Hidden || this.Band.HiddenResolved || (this.IsFilteredOut && this.Grid != null && this.Grid.HidesFilteredOutRows(this.Band)) || (this is UltraGridGroupByRow && ((UltraGridGroupByRow)this).HasNoShownRows); }
 		}
 
-		public int Height { get; set; } = 20;
+		/// <summary>The row's shown height; setting it sizes the row as a drag of its bottom edge does (a drop-down's row keeps what is set).</summary>
+		public int Height
+		{
+			get { return this.Grid != null ? this.Grid.ShownRowHeight(this) : this.height; }
+			set { if (this.Grid != null) this.Grid.SizeRow(this, value); else this.height = value; }
+		}
+		private int height = 20;
 		public Activation Activation { get; set; }
 		/// <summary>The row's description (a group-by row's says how many of its rows are shown).</summary>
 		public virtual string Description { get; set; }

@@ -7,6 +7,8 @@ namespace Infragistics.Win.UltraWinSchedule
 		None = 0,
 		Appointments = 1,
 		Owners = 2,
-		All = Appointments | Owners
+		/// <summary>The calendar's settings: its week settings (FirstDayOfWeek, WeekRule).</summary>
+		Settings = 4,
+		All = Appointments | Owners | Settings
 	}
 }

@@ -331,10 +331,12 @@ namespace Infragistics.Win.UltraWinSchedule
 			return date.Date.AddDays(-back);
 		}
 
-		/// <summary>Writes the owners (with their colour, the working hours' back colour) and appointments (with their description and location) to the stream (as XML).</summary>
+		/// <summary>Writes the week settings, the owners (with their colour, the working hours' back colour) and appointments (with their description and location) to the stream (as XML).</summary>
 		public void Save(System.IO.Stream stream, CalendarInfoCategories categories)
 		{
 			System.Xml.Linq.XElement root = new System.Xml.Linq.XElement("CalendarInfo");
+			if ((categories & CalendarInfoCategories.Settings) != 0)
+				root.Add(new System.Xml.Linq.XAttribute("FirstDayOfWeek", this.FirstDayOfWeek), new System.Xml.Linq.XAttribute("WeekRule", this.WeekRule));
 			if ((categories & CalendarInfoCategories.Owners) != 0)
 				foreach (Owner owner in this.Owners)
 					if (!owner.IsUnassigned)
@@ -355,10 +357,16 @@ namespace Infragistics.Win.UltraWinSchedule
 			stream.Write(bytes, 0, bytes.Length);
 		}
 
-		/// <summary>Reads what Save wrote (one line of the stream), replacing the owners and appointments.</summary>
+		/// <summary>Reads what Save wrote (one line of the stream), replacing the week settings (where written), the owners and appointments.</summary>
 		public void Load(System.IO.Stream stream, CalendarInfoCategories categories)
 		{
 			System.Xml.Linq.XElement root = System.Xml.Linq.XElement.Parse(ReadLine(stream));
+			// Before the owners, whose change has the main dialogs read the settings back into their options.
+			if ((categories & CalendarInfoCategories.Settings) != 0 && root.Attribute("FirstDayOfWeek") != null)
+			{
+				this.FirstDayOfWeek = (FirstDayOfWeek)System.Enum.Parse(typeof(FirstDayOfWeek), (string)root.Attribute("FirstDayOfWeek"));
+				this.WeekRule = (System.Globalization.CalendarWeekRule)System.Enum.Parse(typeof(System.Globalization.CalendarWeekRule), (string)root.Attribute("WeekRule"));
+			}
 			if ((categories & CalendarInfoCategories.Appointments) != 0)
 				this.Appointments.Clear();
 			if ((categories & CalendarInfoCategories.Owners) != 0)

@@ -151,7 +151,8 @@ namespace Infragistics.Win.UltraWinSchedule
 					if (this.arrangingSlotScrollBar)
 						return;
 					int step = System.Math.Max(1, this.columnScrollBar.SmallChange);
-					this.firstColumn = this.columnScrollBar.Value / step * step;
+					// Up to a step: the bar's end (count - in view) then shows the last columns (FirstColumn keeps it within them), and a step back from there the page before.
+					this.firstColumn = (this.columnScrollBar.Value + step - 1) / step * step;
 					this.Invalidate();
 				};
 				this.Controls.Add(this.columnScrollBar);
