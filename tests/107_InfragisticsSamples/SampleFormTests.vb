@@ -75,7 +75,7 @@ Public Class SampleFormTests
                 Member(Of UltraOptionSet)(form, "optionName").Value = "Left"
                 Application.DoEvents()
                 ' Where the grid lays each column's cells out (the sample's table may be empty here).
-                Dim bounds = DirectCast(GetType(UltraGrid).GetMethod("GetCellBounds", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {grid.DisplayLayout.Bands(0), 0}), List(Of KeyValuePair(Of UltraGridColumn, Rectangle)))
+                Dim bounds = DirectCast(GetType(UltraGrid).GetMethod("GetCellBounds", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {grid.DisplayLayout.Bands(0), 0, True}), List(Of KeyValuePair(Of UltraGridColumn, Rectangle)))
                 Dim rect = Function(key As String) bounds.Single(Function(b) b.Key Is cols(key)).Value
                 ' The columns fixed on the left lead the line; those fixed on the right end it, inside the grid, while the others scroll past.
                 Assert.True(rect("CountryCode").X < rect("Region").X AndAlso rect("CountryName").X < rect("Region").X)

@@ -81,8 +81,8 @@ Public Class Form1Tests
     Public Sub CaptionMenuButton_AutoHide_PutsThePaneOnATabAtTheLeftEdge()
         Dim tree = form.UltraDockManager1.PaneFromControl(form.UltraTree1)
         Dim window = tree.DockableWindow
-        ' The menu button is left of the pin and close buttons.
-        Raise(window, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, window.Width - 46, 10, 0))
+        ' The menu button is left of the pin and close buttons (24 pixels each, with 2 between, while touch is enabled).
+        Raise(window, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, window.Width - 66, 15, 0))
         Dim menu = DirectCast(GetType(DockableWindow).GetField("paneMenu", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(window), ContextMenuStrip)
         menu.Items.Cast(Of ToolStripItem)().Single(Function(i) i.Text = "Auto Hide").PerformClick()
         Assert.False(tree.Pinned)

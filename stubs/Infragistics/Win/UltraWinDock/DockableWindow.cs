@@ -8,8 +8,18 @@ namespace Infragistics.Win.UltraWinDock
 {
 	public class DockableWindow : Panel
 	{
-		internal const int CaptionHeight = 20;
-		private const int ButtonSize = 16;
+		/// <summary>The caption's height, larger where touch metrics apply.</summary>
+		internal int CaptionHeight
+		{
+			get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 20); }
+		}
+
+		/// <summary>The size of a caption button, larger where touch metrics apply.</summary>
+		private int ButtonSize
+		{
+			get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 16); }
+		}
+
 		private DockableWindowUIElement rootElement;
 		private PaneCaptionUIElement captionElement;
 		private PaneButtonUIElement closeElement;
@@ -285,6 +295,13 @@ namespace Infragistics.Win.UltraWinDock
 			if (element != null)
 				this.Owner.OnMouseEnterElement(element);
 			this.Invalidate(new Rectangle(0, 0, this.Width, CaptionHeight));
+		}
+
+		/// <summary>The pane's control lies under the caption (a layout after touch metrics were turned on or off fits it to the caption's new height).</summary>
+		protected override void OnLayout(LayoutEventArgs e)
+		{
+			this.Padding = new Padding(0, this.CaptionHeight, 0, 0);
+			base.OnLayout(e);
 		}
 
 		/// <summary>Focus entering the window activates its pane.</summary>

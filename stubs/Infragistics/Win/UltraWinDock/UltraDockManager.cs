@@ -411,7 +411,7 @@ namespace Infragistics.Win.UltraWinDock
 				// The tab areas are sized first, so that the dock areas are laid out in the room they leave.
 				foreach (UnpinnedTabArea tabArea in this.HostControls<UnpinnedTabArea>().Where(t => t.Owner == this))
 				{
-					int size = this.GetUnpinnedPanes(tabArea).Count > 0 ? UnpinnedTabArea.Thickness : 0;
+					int size = this.GetUnpinnedPanes(tabArea).Count > 0 ? tabArea.Thickness : 0;
 					if (tabArea.Dock == DockStyle.Left || tabArea.Dock == DockStyle.Right)
 						tabArea.Width = size;
 					else
@@ -485,9 +485,9 @@ namespace Infragistics.Win.UltraWinDock
 					? group.Panes[group.SelectedTabIndex] : shown[0];
 				if (shown.Count > 1)
 				{
-					Rectangle strip = new Rectangle(rect.X, rect.Bottom - WindowDockingArea.TabStripHeight, rect.Width, WindowDockingArea.TabStripHeight);
+					Rectangle strip = new Rectangle(rect.X, rect.Bottom - control.TabStripHeight, rect.Width, control.TabStripHeight);
 					control.TabStrips.Add(new DockTabStrip(strip, group, shown, selected));
-					rect.Height = Math.Max(0, rect.Height - WindowDockingArea.TabStripHeight);
+					rect.Height = Math.Max(0, rect.Height - control.TabStripHeight);
 				}
 				this.LayoutPane(control, selected, rect);
 				return;

@@ -7,7 +7,11 @@ namespace Infragistics.Win.UltraWinDock
 {
 	public class UnpinnedTabArea : Control
 	{
-		internal const int Thickness = 22;
+		/// <summary>The strip's thickness while it shows tabs, larger where touch metrics apply.</summary>
+		internal int Thickness
+		{
+			get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 22); }
+		}
 
 		public UnpinnedTabArea()
 		{
@@ -30,6 +34,15 @@ namespace Infragistics.Win.UltraWinDock
 		internal Rectangle GetTabBounds(int index)
 		{
 			return this.Vertical ? new Rectangle(0, index * 120, this.Width, 118) : new Rectangle(index * 120, 0, 118, this.Height);
+		}
+
+		/// <summary>A layout after touch metrics were turned on or off gives the strip its new thickness.</summary>
+		protected override void OnLayout(LayoutEventArgs e)
+		{
+			base.OnLayout(e);
+			int extent = this.Vertical ? this.Width : this.Height;
+			if (extent > 0 && extent != this.Thickness && this.Panes.Count > 0)
+				this.Owner.PerformLayout();
 		}
 
 		protected override void OnPaint(PaintEventArgs e)

@@ -7,7 +7,12 @@ namespace Infragistics.Win.UltraWinDock
 {
 	public class WindowDockingArea : Panel
 	{
-		internal const int TabStripHeight = 22;
+		/// <summary>The height of a tab group's tabs, larger where touch metrics apply.</summary>
+		internal int TabStripHeight
+		{
+			get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 22); }
+		}
+
 		private readonly List<DockTabStrip> tabStrips = new List<DockTabStrip>();
 
 		public WindowDockingArea()
@@ -66,6 +71,14 @@ namespace Infragistics.Win.UltraWinDock
 					break;
 				}
 			}
+		}
+
+		/// <summary>A layout after touch metrics were turned on or off lays the tabs out again at their new height.</summary>
+		protected override void OnLayout(LayoutEventArgs e)
+		{
+			base.OnLayout(e);
+			if (this.Owner != null && this.tabStrips.Exists(strip => strip.Bounds.Height != this.TabStripHeight))
+				this.Owner.PerformLayout();
 		}
 
 		protected override void OnResize(System.EventArgs e)

@@ -301,6 +301,9 @@ namespace Infragistics.Win.UltraWinGrid
 			if (target == null)
 				return false;
 			this.ActiveCell = target;
+			// The cell made active is scrolled into view sideways, as the row is (by the least distance).
+			if (this.activeCell == target)
+				this.ScrollColumnIntoView(target.Column, false);
 			return this.activeCell == target;
 		}
 
@@ -1300,8 +1303,9 @@ namespace Infragistics.Win.UltraWinGrid
 			return Math.Max(0, band.Override.CellSpacing > 0 ? band.Override.CellSpacing : this.displayLayout.Override.CellSpacing);
 		}
 
-		/// <summary>The bounds of the band's shown columns (ordered by visible position) on the line at y: a picture button column is two lines wide, a column whose width was set is that wide, the others share the rest (half of it where the horizontal view leaves room for child bands).</summary>
-		private List<KeyValuePair<UltraGridColumn, Rectangle>> GetCellBounds(UltraGridBand band, int y)
+		/// <summary>The bounds of the band's shown columns (ordered by visible position) on the line at y: a picture button column is two lines wide, a column whose width was set is that wide, the others share the rest (half of it where the horizontal view leaves room for child bands).
+		/// Unless pinRight is false, the columns fixed on the right of a line wider than the grid are moved to its right edge.</summary>
+		private List<KeyValuePair<UltraGridColumn, Rectangle>> GetCellBounds(UltraGridBand band, int y, bool pinRight = true)
 		{
 			// Columns whose header is fixed on the left (where the layout uses fixed headers) come first, those fixed on the right last.
 			Func<UltraGridColumn, bool> fixedOnLeft = c => this.IsFixedColumn(c) && c.Header.FixOnRight != DefaultableBoolean.True;
@@ -1364,7 +1368,7 @@ namespace Infragistics.Win.UltraWinGrid
 			for (int i = 0; i < columns.Count; i++)
 				if (fixedOnRight(columns[i]))
 					fixedRight += pictureButton(columns[i]) ? buttonWidth : bounds[i].Value.Width;
-			if (fixedRight > 0 && x > this.RowsAreaWidth)
+			if (pinRight && fixedRight > 0 && x > this.RowsAreaWidth)
 			{
 				int edge = this.RowsAreaWidth - fixedRight;
 				for (int i = 0; i < bounds.Count; i++)
@@ -1541,14 +1545,17 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			int saved = this.hScrollOffset;
 			this.hScrollOffset = 0;
-			List<KeyValuePair<UltraGridColumn, Rectangle>> all = this.GetCellBounds(column.Band, 0);
+			List<KeyValuePair<UltraGridColumn, Rectangle>> all = this.GetCellBounds(column.Band, 0, false);
 			this.hScrollOffset = saved;
 			int index = all.FindIndex(k => k.Key == column);
-			if (index < 0)
+			// A fixed column shows at any scroll; the others show between the columns fixed on the left and those fixed on the right.
+			if (index < 0 || this.IsFixedColumn(column))
 				return;
-			int indent = this.RowIndent(column.Band) + this.RowSelectorWidth(column.Band);
+			int fixedLeft = all.Where(k => this.IsFixedColumn(k.Key) && k.Key.Header.FixOnRight != DefaultableBoolean.True).Sum(k => k.Value.Width);
+			int fixedRight = all.Where(k => this.IsFixedColumn(k.Key) && k.Key.Header.FixOnRight == DefaultableBoolean.True).Sum(k => k.Value.Width);
+			int indent = this.RowIndent(column.Band) + this.RowSelectorWidth(column.Band) + fixedLeft;
 			Rectangle bounds = all[index].Value;
-			int room = this.RowsAreaWidth - indent;
+			int room = this.RowsAreaWidth - indent - fixedRight;
 			int target = leftAlign || bounds.X - indent < saved ? bounds.X - indent : bounds.Right - indent > saved + room ? bounds.Right - indent - room : saved;
 			this.hScrollOffset = Math.Max(0, Math.Min(target, all[all.Count - 1].Value.Right - this.RowsAreaWidth));
 			if (this.hScrollBar != null)

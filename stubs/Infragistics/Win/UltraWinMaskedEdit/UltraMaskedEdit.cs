@@ -184,6 +184,10 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 			DateTime date;
 			if (this.EditAs == EditAsType.Time)
 			{
+				// Seconds left empty ("07:45:" or "07:45:__") read as 0 seconds: the text less its trailing prompts and separator.
+				text = text.TrimEnd(this.Prompt, ' ');
+				if (text.EndsWith(culture.DateTimeFormat.TimeSeparator))
+					text = text.Substring(0, text.Length - culture.DateTimeFormat.TimeSeparator.Length);
 				DateTime day = this.value is DateTime ? ((DateTime)this.value).Date : DateTime.Today;
 				int hours, minutes, seconds = 0;
 				bool digits = (text.Length == 4 || text.Length == 6) && text.Trim("0123456789".ToCharArray()).Length == 0;

@@ -1051,6 +1051,9 @@ namespace Infragistics.Win.UltraWinSchedule
 					: !shown.Key.Appearance.BackColor.IsEmpty ? shown.Key.Appearance.BackColor : System.Drawing.Color.LightSteelBlue;
 				using (System.Drawing.SolidBrush brush = new System.Drawing.SolidBrush(fill))
 					g.FillRectangle(brush, box);
+				// An unselected one with no back colour of its own takes the look's AppointmentAppearance (its back colours) where set.
+				if (!selected && shown.Key.Appearance.BackColor.IsEmpty)
+					this.FillWith(g, box, this.CalendarLook.AppointmentAppearance);
 				g.DrawRectangle(selected ? System.Drawing.Pens.Black : System.Drawing.Pens.SteelBlue, box.X, box.Y, box.Width - 1, box.Height - 1);
 				// The appointment's element holds its subject's text element; the creation filter may add elements (images) or move it.
 				DayView.AppointmentUIElement appointment = new DayView.AppointmentUIElement(this.UIElement, shown.Key) { Rect = box };

@@ -115,7 +115,7 @@ namespace Infragistics.Win.UltraWinSchedule
 					// Daily, Weekly and Monthly put the appointments under a heading for each day, week or month.
 					DateTime day = appointment.StartDateTime.Date;
 					string heading = this.PrintStyle == SchedulePrintStyle.Daily ? day.ToLongDateString()
-						: this.PrintStyle == SchedulePrintStyle.Weekly ? "Week of " + day.AddDays(-(int)day.DayOfWeek).ToShortDateString()
+						: this.PrintStyle == SchedulePrintStyle.Weekly ? "Week of " + this.CalendarInfo.GetDateForFirstDayOfWeek(day).ToShortDateString()
 						: this.PrintStyle == SchedulePrintStyle.Monthly ? day.ToString("Y") : null;
 					if (heading != null && heading != period)
 						this.lines.Add(period = heading);

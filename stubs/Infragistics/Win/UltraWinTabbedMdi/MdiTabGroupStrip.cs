@@ -17,7 +17,12 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 	/// </summary>
 	internal class MdiTabGroupStrip : Control
 	{
-		private const int ButtonSize = 16;
+		/// <summary>The size of a button of the strip or a tab, larger where touch metrics apply.</summary>
+		private int ButtonSize
+		{
+			get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 16); }
+		}
+
 		private readonly UltraTabbedMdiManager manager;
 		private readonly System.Windows.Forms.ToolTip toolTip = new System.Windows.Forms.ToolTip();
 		private readonly List<KeyValuePair<MdiTab, Rectangle>> tabRects = new List<KeyValuePair<MdiTab, Rectangle>>();
@@ -74,14 +79,22 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			return Pick(setting(this.Settings), setting(this.manager.TabGroupSettings));
 		}
 
-		/// <summary>The strip's height: TabHeight where set, else the font's height and a margin.</summary>
+		/// <summary>The strip's height: TabHeight where set, else the font's height and a margin (larger where touch metrics apply).</summary>
 		public int PreferredHeight
 		{
 			get
 			{
 				int height = this.GroupSetting(s => s.TabHeight);
-				return (height > 0 ? height : this.Font.Height + 8) + 3;
+				return (height > 0 ? height : Infragistics.Win.Touch.UltraTouchProvider.Scale(this, this.Font.Height + 8)) + 3;
 			}
+		}
+
+		/// <summary>A layout after touch metrics were turned on or off lays the groups out again at the strip's new height.</summary>
+		protected override void OnLayout(LayoutEventArgs e)
+		{
+			base.OnLayout(e);
+			if (this.Visible && this.Height != this.PreferredHeight)
+				this.manager.LayoutTabs();
 		}
 
 		/// <summary>The width that shows the selected tab whole with the strip's buttons (a group shrunk beside a maximized one).</summary>

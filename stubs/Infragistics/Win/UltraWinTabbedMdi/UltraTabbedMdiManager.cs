@@ -896,7 +896,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		/// long as its extent with a splitter between (LayoutGroups): the group's tab strip on the parent form over the client's edge
 		/// of the group, its forms borderless in the rest, the selected tab's form in front of the others.
 		/// </summary>
-		private void LayoutTabs()
+		internal void LayoutTabs()
 		{
 			if (this.mdiParent == null || this.mdiClient == null || this.IsUpdating || this.layingOut || this.mdiParent.IsDisposed || this.mdiParent.Disposing)
 				return;
