@@ -96,7 +96,7 @@ Public Class FeatureControlPanelTests
                      Assert.Equal("NodeSpacingBefore (6)", Find(Of Label)(panel, "lblNodeSpacingBefore").Text)
                      Find(Of Button)(panel, "cmdResetNodeSpacingBefore").PerformClick()
                  End Sub)
-        Assert.Equal(0, Tree.Override.NodeSpacingBefore)
+        Assert.Equal(-1, Tree.Override.NodeSpacingBefore)
 
         UsePanel(NewFeatureType.MultilineNodes,
                  Sub(panel) Find(Of CheckBox)(panel, "chkMultiline").CheckState = CheckState.Checked)

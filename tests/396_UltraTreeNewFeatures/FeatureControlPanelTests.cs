@@ -101,7 +101,7 @@ public class FeatureControlPanelTests : IDisposable
             Assert.Equal(6, Tree.Override.NodeSpacingBefore);
             Find<Button>(panel, "cmdResetNodeSpacingBefore").PerformClick();
         });
-        Assert.Equal(0, Tree.Override.NodeSpacingBefore);
+        Assert.Equal(-1, Tree.Override.NodeSpacingBefore);
 
         bool redrawn = false, redrawnWhileOpen = false;
         Tree.Invalidated += (s, e) => redrawn = true;

@@ -75,7 +75,7 @@ namespace Infragistics.Win.Touch
 			base.Dispose(disposing);
 		}
 
-		/// <summary>Whether touch metrics apply to the control: the provider of the nearest control around it (or the control itself) that is a provider's containing control decides.</summary>
+		/// <summary>Whether touch metrics apply to the control: the provider of the nearest control around it (or the control itself, or the form owning its form) that is a provider's containing control decides.</summary>
 		internal static bool IsTouchEnabled(Control control)
 		{
 			UltraTouchProvider provider = ProviderOf(control);
@@ -100,7 +100,8 @@ namespace Infragistics.Win.Touch
 				}
 			if (live.Count == 0)
 				return null;
-			for (Control c = control; c != null; c = c.Parent)
+			// A form of its own that another form owns (a floating pane's window) is inside its owner.
+			for (Control c = control; c != null; c = c.Parent ?? (c is Form ? ((Form)c).Owner : null))
 				foreach (UltraTouchProvider provider in live)
 					if (provider.containingControl == c)
 						return provider;
@@ -119,6 +120,9 @@ namespace Infragistics.Win.Touch
 		{
 			foreach (Control child in control.Controls)
 				Apply(child, layout);
+			if (control is Form)
+				foreach (Form owned in ((Form)control).OwnedForms)
+					Apply(owned, layout);
 			if (IsOneLineEditor(control))
 				ApplyFont(control, IsTouchEnabled(control));
 			if (layout)

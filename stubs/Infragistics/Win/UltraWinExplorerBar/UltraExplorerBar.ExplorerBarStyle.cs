@@ -38,6 +38,13 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			for (int i = 0; ; i++)
 			{
 				UltraExplorerBarGroup group = this.groups[i];
+				// A hidden group takes no place: the groups after it close up.
+				if (!group.Visible)
+				{
+					if (i == index)
+						return new Rectangle(area.X, rowTop, 0, 0);
+					continue;
+				}
 				int span = Math.Min(columns, Math.Max(1, group.ColumnsSpanned));
 				if (column > 0 && column + span > columns)
 				{
@@ -69,10 +76,10 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			}
 		}
 
-		/// <summary>The height below a group's header in the ExplorerBar style: none while collapsed; its container's ContainerHeight (its own, else the bar's group settings', else two thirds of the bar's height, as in the Toolbox styles); else its items' lines.</summary>
+		/// <summary>The height below a group's header in the ExplorerBar style: none while collapsed or hidden; its container's ContainerHeight (its own, else the bar's group settings', else two thirds of the bar's height, as in the Toolbox styles); else its items' lines.</summary>
 		private int StackedContentHeight(UltraExplorerBarGroup group)
 		{
-			if (!group.Expanded)
+			if (!group.Expanded || !group.Visible)
 				return 0;
 			if (!group.HasContainer)
 				return this.ItemsHeight(group);

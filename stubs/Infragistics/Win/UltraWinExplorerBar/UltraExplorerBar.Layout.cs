@@ -135,10 +135,20 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			return new Padding(MarginSide(own.Left, bar.Left, 8), MarginSide(own.Top, bar.Top, 4), MarginSide(own.Right, bar.Right, 0), MarginSide(own.Bottom, bar.Bottom, 4));
 		}
 
-		/// <summary>The height the group's items need: their lines and both margins above and below.</summary>
+		/// <summary>The height the group's items need: the lines of those shown and both margins above and below.</summary>
 		private int ItemsHeight(UltraExplorerBarGroup group)
 		{
-			return group.Items.Count * this.ItemLineHeight(group) + this.InnerMargins(group).Vertical + this.OuterMargins(group).Vertical;
+			return ShownItems(group, group.Items.Count) * this.ItemLineHeight(group) + this.InnerMargins(group).Vertical + this.OuterMargins(group).Vertical;
+		}
+
+		/// <summary>The number of the group's items before the index that show (Visible).</summary>
+		private static int ShownItems(UltraExplorerBarGroup group, int index)
+		{
+			int shown = 0;
+			for (int i = 0; i < index; i++)
+				if (group.Items[i].Visible)
+					shown++;
+			return shown;
 		}
 
 		/// <summary>The group's item area (or its container's place): its content less the outer margins.</summary>

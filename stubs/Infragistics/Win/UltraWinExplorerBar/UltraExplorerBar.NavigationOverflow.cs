@@ -29,14 +29,17 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			return this.style == UltraExplorerBarStyle.OutlookNavigationPane && index >= this.NavigationHeaderCount;
 		}
 
-		/// <summary>The overflow area's button of a group without a header: the buttons stand side by side from the left, those that would reach the quick customize button's place are left out.</summary>
+		/// <summary>The overflow area's button of a shown group without a header: the buttons stand side by side from the left, those that would reach the quick customize button's place are left out.</summary>
 		private Rectangle GetNavigationOverflowButtonBounds(int index)
 		{
 			Rectangle area = this.NavigationOverflowArea;
-			if (area.Height == 0 || !this.IsInNavigationOverflow(index))
+			if (area.Height == 0 || !this.IsInNavigationOverflow(index) || !this.groups[index].Visible)
 				return Rectangle.Empty;
-			int size = area.Height - 4;
-			Rectangle button = new Rectangle(area.X + 2 + (index - this.NavigationHeaderCount) * (size + 2), area.Y + 2, size, size);
+			int size = area.Height - 4, place = 0;
+			for (int i = this.NavigationHeaderCount; i < index; i++)
+				if (this.groups[i].Visible)
+					place++;
+			Rectangle button = new Rectangle(area.X + 2 + place * (size + 2), area.Y + 2, size, size);
 			return button.Right <= area.Right - area.Height ? button : Rectangle.Empty;
 		}
 

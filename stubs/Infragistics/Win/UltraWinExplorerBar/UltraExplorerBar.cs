@@ -314,13 +314,13 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			}
 		}
 
-		/// <summary>The group whose container is shown; the first group until another is selected.</summary>
+		/// <summary>The group whose container is shown; the first shown group until another is selected (and while the selected one is hidden).</summary>
 		public UltraExplorerBarGroup SelectedGroup
 		{
 			get
 			{
-				if (this.selectedGroup == null || this.groups.IndexOf(this.selectedGroup) < 0)
-					this.selectedGroup = this.groups.Count > 0 ? this.groups[0] : null;
+				if (this.selectedGroup == null || this.groups.IndexOf(this.selectedGroup) < 0 || !this.selectedGroup.Visible)
+					this.selectedGroup = this.FirstShownGroup();
 				return this.selectedGroup;
 			}
 			set
@@ -340,6 +340,15 @@ namespace Infragistics.Win.UltraWinExplorerBar
 				if (changed && this.SelectedGroupChanged != null)
 					this.SelectedGroupChanged(this, new GroupEventArgs(value));
 			}
+		}
+
+		/// <summary>The first group that shows (Visible), or null.</summary>
+		private UltraExplorerBarGroup FirstShownGroup()
+		{
+			foreach (UltraExplorerBarGroup group in this.groups)
+				if (group.Visible)
+					return group;
+			return null;
 		}
 
 		public void BeginInit()
@@ -380,13 +389,13 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			return new Rectangle(area.X, top, area.Width, this.HeadersHeight(index, index + 1));
 		}
 
-		/// <summary>The height of the headers of the groups from start up to end (a group whose HeaderVisible is False, in its own or the bar's settings, or that the navigation pane shows in its overflow area, has none).</summary>
+		/// <summary>The height of the headers of the groups from start up to end (a hidden group, one whose HeaderVisible is False, in its own or the bar's settings, or one that the navigation pane shows in its overflow area, has none).</summary>
 		private int HeadersHeight(int start, int end)
 		{
 			int height = 0;
 			for (int i = Math.Max(0, start); i < end; i++)
 			{
-				if (this.IsInNavigationOverflow(i))
+				if (!this.groups[i].Visible || this.IsInNavigationOverflow(i))
 					continue;
 				DefaultableBoolean visible = this.groups[i].Settings.HeaderVisible;
 				if ((visible == DefaultableBoolean.Default ? this.GroupSettings.HeaderVisible : visible) != DefaultableBoolean.False)
@@ -446,10 +455,11 @@ namespace Infragistics.Win.UltraWinExplorerBar
 					continue;
 				e.Graphics.SetClip(content);
 				for (int i = 0; i < selected.Items.Count; i++)
-					this.DrawItem(e.Graphics, selected.Items[i], this.GetItemBounds(selected, i));
+					if (selected.Items[i].Visible)
+						this.DrawItem(e.Graphics, selected.Items[i], this.GetItemBounds(selected, i));
 				// The active item shows a focus rectangle while the bar has focus, unless the draw filter takes over the focus phase.
 				int active = this.activeItem == null ? -1 : selected.Items.IndexOf(this.activeItem);
-				if (this.Focused && active >= 0)
+				if (this.Focused && active >= 0 && this.activeItem.Visible)
 				{
 					Rectangle focus = this.GetItemBounds(selected, active);
 					UIElementDrawParams drawParams = new UIElementDrawParams { Graphics = e.Graphics, Element = this.UIElement, ElementDrawingRect = focus, DrawPhase = DrawPhase.BeforeDrawFocus };
@@ -515,15 +525,15 @@ namespace Infragistics.Win.UltraWinExplorerBar
 			get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 22); }
 		}
 
-		/// <summary>The line of a shown group's item (a group without a container lists its items from the top of its item area, inside its inner margins, less what they are scrolled by).</summary>
+		/// <summary>The line of a shown group's item (a group without a container lists its shown items from the top of its item area, inside its inner margins, less what they are scrolled by); a hidden item's has no height.</summary>
 		private Rectangle GetItemBounds(UltraExplorerBarGroup group, int index)
 		{
 			int scrolled = this.itemScrollBar.Visible && !this.IsExplorerBarStyle ? this.itemScrollBar.Value : 0;
 			Rectangle area = this.ItemArea(group);
 			Padding inner = this.InnerMargins(group);
 			int width = area.Width - inner.Horizontal - (this.itemScrollBar.Visible && !this.IsExplorerBarStyle ? this.itemScrollBar.Width : 0);
-			int line = this.ItemLineHeight(group);
-			return new Rectangle(area.X + inner.Left, area.Y + inner.Top + index * line - scrolled, Math.Max(0, width), line);
+			int line = group.Items[index].Visible ? this.ItemLineHeight(group) : 0;
+			return new Rectangle(area.X + inner.Left, area.Y + inner.Top + ShownItems(group, index) * this.ItemLineHeight(group) - scrolled, Math.Max(0, width), line);
 		}
 
 		protected override void OnMouseDown(MouseEventArgs e)

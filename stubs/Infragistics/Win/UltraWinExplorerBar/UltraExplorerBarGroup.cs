@@ -72,9 +72,33 @@ namespace Infragistics.Win.UltraWinExplorerBar
 		}
 
 		public string Key { get; set; }
-		public string Text { get; set; }
+		private string text;
+
+		/// <summary>The header's text; a change redraws its bar.</summary>
+		public string Text
+		{
+			get { return this.text; }
+			set
+			{
+				this.text = value;
+				if (this.Bar != null)
+					this.Bar.OnGroupsChanged();
+			}
+		}
 		public string ForceApplyResources { get; set; }
-		public bool Visible { get; set; } = true;
+		private bool visible = true;
+
+		/// <summary>Whether the group shows in its bar (False takes its header and items out, the other groups closing up); a change lays its bar out again.</summary>
+		public bool Visible
+		{
+			get { return this.visible; }
+			set
+			{
+				this.visible = value;
+				if (this.Bar != null)
+					this.Bar.OnGroupsChanged();
+			}
+		}
 		private UltraExplorerBarContainerControl container;
 
 		/// <summary>The panel the group shows in place of items (control container style); made on first use and added to the bar.</summary>

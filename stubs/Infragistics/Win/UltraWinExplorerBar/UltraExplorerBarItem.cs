@@ -4,7 +4,25 @@ namespace Infragistics.Win.UltraWinExplorerBar
 	public class UltraExplorerBarItem
 	{
 		public string Key { get; set; }
-		public string Text { get; set; }
+		private string text;
+
+		/// <summary>The item's text; a change redraws its bar.</summary>
+		public string Text
+		{
+			get { return this.text; }
+			set
+			{
+				this.text = value;
+				this.OnChanged();
+			}
+		}
+
+		/// <summary>Lays the item's bar out again.</summary>
+		private void OnChanged()
+		{
+			if (this.Group != null && this.Group.Bar != null)
+				this.Group.Bar.OnGroupsChanged();
+		}
 
 		/// <summary>The item's text (its key while it has none), as a message naming the item shows it.</summary>
 		public override string ToString()
@@ -52,7 +70,18 @@ namespace Infragistics.Win.UltraWinExplorerBar
 				return new UltraExplorerBarItemSettings { Style = style, Indent = this.Settings.Indent, UseDefaultImage = this.Settings.UseDefaultImage, HotTrackStyle = this.Settings.HotTrackStyle, AllowEdit = this.Settings.AllowEdit };
 			}
 		}
-		public bool Visible { get; set; } = true;
+		private bool visible = true;
+
+		/// <summary>Whether the item shows in its group (False takes its line out, the items below closing up); a change lays its bar out again.</summary>
+		public bool Visible
+		{
+			get { return this.visible; }
+			set
+			{
+				this.visible = value;
+				this.OnChanged();
+			}
+		}
 
 		/// <summary>Shows the item's group in the bar.</summary>
 		public void EnsureItemInView()

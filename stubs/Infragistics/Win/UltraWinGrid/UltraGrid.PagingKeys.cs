@@ -23,7 +23,7 @@ namespace Infragistics.Win.UltraWinGrid
 				this.MoveActiveRow((forward ? 1 : -1) * (page ? Math.Max(1, (this.RowsAreaHeight - this.FixedTopHeight - this.FixedBottomHeight) / this.LineHeight - 1) : int.MaxValue / 2));
 			if (!page && this.activeCell != null)
 			{
-				List<UltraGridColumn> columns = UltraGridCardArea.ShownColumns(this.activeCell.Row.Band);
+				List<UltraGridColumn> columns = this.CellOrder(this.activeCell.Row.Band);
 				if (columns.Count > 0)
 				{
 					this.ActiveCell = this.activeCell.Row.Cells[columns[forward ? columns.Count - 1 : 0]];

@@ -273,7 +273,7 @@ namespace Infragistics.Win.UltraWinGrid
 			else if (cell != null)
 			{
 				// The next or previous cell is that of the shown columns in their shown order.
-				List<UltraGridColumn> columns = UltraGridCardArea.ShownColumns(cell.Row.Band);
+				List<UltraGridColumn> columns = this.CellOrder(cell.Row.Band);
 				int column = columns.IndexOf(cell.Column);
 				int lastColumn = columns.Count - 1;
 				UltraGridRow next = cell.Row.GetSibling(SiblingRow.Next);
@@ -1245,7 +1245,12 @@ namespace Infragistics.Win.UltraWinGrid
 			RowSizing sizing = band.Override.RowSizing != RowSizing.Default ? band.Override.RowSizing : this.displayLayout.Override.RowSizing;
 			if ((sizing != RowSizing.AutoFixed && sizing != RowSizing.AutoFree) || !band.Columns.Cast<UltraGridColumn>().Any(c => c.CellMultiLineResolved == DefaultableBoolean.True))
 				return new List<KeyValuePair<UltraGridColumn, Rectangle>>();
-			return this.GetCellBounds(band, 0).Where(c => c.Key.CellMultiLineResolved == DefaultableBoolean.True).ToList();
+			// Measured on the cells' full widths: scrolled sideways, a cell under the left (or a right fixed) edge shows only in part.
+			int saved = this.hScrollOffset;
+			this.hScrollOffset = 0;
+			List<KeyValuePair<UltraGridColumn, Rectangle>> cells = this.GetCellBounds(band, 0, false).Where(c => c.Key.CellMultiLineResolved == DefaultableBoolean.True).ToList();
+			this.hScrollOffset = saved;
+			return cells;
 		}
 
 		/// <summary>The rows' heights in the lines last laid out (RowHeight).</summary>
@@ -1303,14 +1308,26 @@ namespace Infragistics.Win.UltraWinGrid
 			return Math.Max(0, band.Override.CellSpacing > 0 ? band.Override.CellSpacing : this.displayLayout.Override.CellSpacing);
 		}
 
-		/// <summary>The bounds of the band's shown columns (ordered by visible position) on the line at y: a picture button column is two lines wide, a column whose width was set is that wide, the others share the rest (half of it where the horizontal view leaves room for child bands).
+		/// <summary>The band's shown columns in the order a line shows them: those whose header is fixed on the left (where the layout uses fixed headers) first, those fixed on the right last, each part by group and visible position.</summary>
+		private List<UltraGridColumn> LineColumns(UltraGridBand band)
+		{
+			return band.Columns.Where(c => !c.Hidden && !this.HiddenByCollapsedGroup(c)).OrderBy(c => c.Header.VisiblePosition).OrderBy(GroupOrder)
+				.OrderBy(c => !this.IsFixedColumn(c) ? 1 : c.Header.FixOnRight == DefaultableBoolean.True ? 2 : 0).ToList();
+		}
+
+		/// <summary>The band's shown columns in the order its cells show, the order the keys step through them: a card's (VisiblePosition), else a line's.</summary>
+		private List<UltraGridColumn> CellOrder(UltraGridBand band)
+		{
+			return band.CardView ? UltraGridCardArea.ShownColumns(band) : this.LineColumns(band);
+		}
+
+		/// <summary>The bounds of the band's shown columns (in LineColumns order) on the line at y: a picture button column is two lines wide, a column whose width was set is that wide, the others share the rest (half of it where the horizontal view leaves room for child bands).
 		/// Unless pinRight is false, the columns fixed on the right of a line wider than the grid are moved to its right edge.</summary>
 		private List<KeyValuePair<UltraGridColumn, Rectangle>> GetCellBounds(UltraGridBand band, int y, bool pinRight = true)
 		{
-			// Columns whose header is fixed on the left (where the layout uses fixed headers) come first, those fixed on the right last.
 			Func<UltraGridColumn, bool> fixedOnLeft = c => this.IsFixedColumn(c) && c.Header.FixOnRight != DefaultableBoolean.True;
 			Func<UltraGridColumn, bool> fixedOnRight = c => this.IsFixedColumn(c) && c.Header.FixOnRight == DefaultableBoolean.True;
-			List<UltraGridColumn> columns = band.Columns.Where(c => !c.Hidden && !this.HiddenByCollapsedGroup(c)).OrderBy(c => c.Header.VisiblePosition).OrderBy(GroupOrder).OrderBy(c => fixedOnRight(c) ? 2 : fixedOnLeft(c) ? 0 : 1).ToList();
+			List<UltraGridColumn> columns = this.LineColumns(band);
 			int indent = this.RowIndent(band) + this.RowSelectorWidth(band);
 			int buttonWidth = 2 * this.LineHeight;
 			// A button column that shows a picture is two lines wide; one that shows its text is sized as a text column.
@@ -2742,13 +2759,13 @@ namespace Infragistics.Win.UltraWinGrid
 			e.SuppressKeyPress = true;
 		}
 
-		/// <summary>Tab moves to the next (Shift+Tab the previous) cell and edits it; a check box cell only becomes active (Space ticks it, Tab goes on).</summary>
+		/// <summary>Tab moves to the next (Shift+Tab the previous) cell and edits it where it can be edited; a check box or option set cell only becomes active (Space ticks it, a click picks an option, Tab goes on).</summary>
 		private void TabToCell(bool back)
 		{
 			// Past the last cell (the first one, going back) Tab leaves the grid for the form's next control.
 			if (!this.PerformAction(back ? UltraGridAction.PrevCellByTab : UltraGridAction.NextCellByTab) && this.FindForm() != null)
 				this.FindForm().SelectNextControl(this, !back, true, true, true);
-			else if (this.activeCell != null && !(this.activeCell.EditorResolved is CheckEditor))
+			else if (this.activeCell != null && !(this.activeCell.EditorResolved is CheckEditor) && OptionSetOf(this.activeCell.Column) == null)
 				this.BeginCellEdit(this.activeCell, null);
 			this.Invalidate();
 		}
@@ -3176,19 +3193,14 @@ namespace Infragistics.Win.UltraWinGrid
 				this.OnAfterRowRegionScroll();
 		}
 
-		private bool ActiveCellIsCheckBox
-		{
-			get { return this.activeCell != null && this.activeCell.EditorResolved is CheckEditor; }
-		}
-
 		protected override bool IsInputKey(Keys keyData)
 		{
 			Keys key = keyData & Keys.KeyCode;
-			// Tab from a check box cell that Tab made active goes on to the next cell.
-			return key == Keys.Up || key == Keys.Down || key == Keys.Left || key == Keys.Right || (key == Keys.Tab && this.ActiveCellIsCheckBox) || base.IsInputKey(keyData);
+			// Tab from the active cell, edited or not, goes on to the next cell.
+			return key == Keys.Up || key == Keys.Down || key == Keys.Left || key == Keys.Right || (key == Keys.Tab && this.activeCell != null) || base.IsInputKey(keyData);
 		}
 
-		/// <summary>Keys: F2 edits the active header where the user may edit it (UltraGrid.HeaderEditing.cs), else the active cell; up and down move the active row, left and right the active cell, the paging keys (UltraGrid.PagingKeys.cs) both; Delete deletes rows.</summary>
+		/// <summary>Keys: F2 edits the active header where the user may edit it (UltraGrid.HeaderEditing.cs), else the active cell; Tab and Shift+Tab move to the next and previous cell (TabToCell), up and down move the active row, left and right the active cell, the paging keys (UltraGrid.PagingKeys.cs) both; Delete deletes rows.</summary>
 		protected override void OnKeyDown(KeyEventArgs e)
 		{
 			base.OnKeyDown(e);
@@ -3198,7 +3210,7 @@ namespace Infragistics.Win.UltraWinGrid
 				return;
 			if (e.KeyCode == Keys.F2)
 				this.BeginCellEdit(this.activeCell, null);
-			else if (e.KeyCode == Keys.Tab && this.ActiveCellIsCheckBox)
+			else if (e.KeyCode == Keys.Tab && this.activeCell != null)
 				this.TabToCell(e.Shift);
 			else if (e.KeyCode == Keys.Up || e.KeyCode == Keys.Down)
 				this.MoveActiveRow(e.KeyCode == Keys.Down ? 1 : -1);

@@ -77,15 +77,15 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 		}
 
 		/// <summary>
-		/// On leaving, a typed date outside MinValue..MaxValue is held at the nearest limit (shown as the value), and text that doesn't read
-		/// as the value (a date part left unfilled) shows the value again.
+		/// On leaving, a typed date outside MinValue..MaxValue is held at the nearest limit, a date shows in full as the value (seconds
+		/// left empty as 00), and text that doesn't read as the value (a date part left unfilled) shows the value again.
 		/// </summary>
 		protected override void OnValidating(CancelEventArgs e)
 		{
 			if (this.value is DateTime)
 				this.Value = this.Held((DateTime)this.value, false);
 			object parsed;
-			if (!this.ParseText(this.Text.Trim(), out parsed) || !object.Equals(this.value, parsed))
+			if (this.value is DateTime || !this.ParseText(this.Text.Trim(), out parsed) || !object.Equals(this.value, parsed))
 				this.ShowValue();
 			base.OnValidating(e);
 		}
@@ -171,7 +171,7 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 
 		/// <summary>
 		/// The value the text gives: none for an empty box; for EditAs Time a time of day ("14:30:00", or the digits "1430" or "143000") on the
-		/// value's day (today while there is none); for DateTime, or a date value, a date; for Double, UInteger and Numeric, or a number
+		/// value's day (today while there is none); for DateTime, a date mask or a date value, a date; for Double, UInteger and Numeric, or a number
 		/// value, a number of the value's type (else double, uint, decimal) from the text less the prompts; otherwise the text (less the
 		/// prompts of a mask). False while the text reads as none of these.
 		/// </summary>
@@ -182,12 +182,12 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 				return true;
 			System.Globalization.CultureInfo culture = System.Globalization.CultureInfo.CurrentCulture;
 			DateTime date;
+			// Seconds left empty ("07:45:" or "07:45:__") read as 0 seconds: the text less its trailing prompts and separator.
+			text = text.TrimEnd(this.Prompt, ' ');
+			if (text.EndsWith(culture.DateTimeFormat.TimeSeparator))
+				text = text.Substring(0, text.Length - culture.DateTimeFormat.TimeSeparator.Length);
 			if (this.EditAs == EditAsType.Time)
 			{
-				// Seconds left empty ("07:45:" or "07:45:__") read as 0 seconds: the text less its trailing prompts and separator.
-				text = text.TrimEnd(this.Prompt, ' ');
-				if (text.EndsWith(culture.DateTimeFormat.TimeSeparator))
-					text = text.Substring(0, text.Length - culture.DateTimeFormat.TimeSeparator.Length);
 				DateTime day = this.value is DateTime ? ((DateTime)this.value).Date : DateTime.Today;
 				int hours, minutes, seconds = 0;
 				bool digits = (text.Length == 4 || text.Length == 6) && text.Trim("0123456789".ToCharArray()).Length == 0;
@@ -198,7 +198,7 @@ namespace Infragistics.Win.UltraWinMaskedEdit
 					parsed = day.Add(date.TimeOfDay);
 				return parsed != null;
 			}
-			if (this.EditAs == EditAsType.DateTime || this.value is DateTime)
+			if (this.EditAs == EditAsType.DateTime || this.value is DateTime || DateMask.ToFormat(NumberMask(this.Mask)) != null)
 			{
 				if (!DateTime.TryParse(text, culture, System.Globalization.DateTimeStyles.None, out date))
 					return false;

@@ -293,9 +293,20 @@ namespace Infragistics.Win.UltraWinSchedule
 		/// <summary>Whether the date holds an appointment (or an occurrence), a holiday or a note.</summary>
 		internal bool HasActivity(System.DateTime date)
 		{
-			return this.GetShownAppointments(date, date.AddDays(1)).Exists(appointment => appointment.StartDateTime < date.AddDays(1) && appointment.EndDateTime > date)
+			return this.GetAppointmentsOfDay(date).Count > 0
 				|| System.Linq.Enumerable.Any(this.Holidays, holiday => holiday.StartDate.Date <= date && date <= holiday.EndDate.Date)
 				|| System.Linq.Enumerable.Any(this.Notes, note => note.Date.Date == date);
+		}
+
+		/// <summary>The appointments (and occurrences) the views list on the date: those starting in its logical day (from LogicalDayOffset after
+		/// its midnight to that time the next day) or running into it from before; an all-day event by its calendar dates.</summary>
+		internal System.Collections.Generic.List<Appointment> GetAppointmentsOfDay(System.DateTime date)
+		{
+			return this.GetShownAppointments(date.AddDays(-1), date.AddDays(2)).FindAll(appointment =>
+			{
+				System.DateTime dayStart = date.Date.Add(appointment.AllDayEvent ? System.TimeSpan.Zero : this.LogicalDayOffset);
+				return appointment.StartDateTime >= dayStart ? appointment.StartDateTime < dayStart.AddDays(1) : appointment.EndDateTime > dayStart;
+			});
 		}
 
 		/// <summary>The appointments the views show from start to end: each appointment, a recurring one by its occurrences instead.</summary>

@@ -797,6 +797,9 @@ namespace Infragistics.Win.UltraWinSchedule
 					&& this.selectionAnchor.Value.Date == time.Value.Date && owner == this.ActiveOwner;
 				// The selection is the clicked owner's: it becomes the active owner.
 				this.ActiveOwner = owner;
+				// A click on an empty slot (without Ctrl) leaves no appointment selected.
+				if (this.pressedAppointment == null && (System.Windows.Forms.Control.ModifierKeys & System.Windows.Forms.Keys.Control) == 0)
+					this.CalendarInfo.SelectedAppointments.Clear();
 				this.SelectTimeSlots(extend ? this.selectionAnchor.Value : time.Value, time.Value);
 				// Under touch metrics a drag (a swipe) scrolls the slots instead of selecting them.
 				if (Infragistics.Win.Touch.UltraTouchProvider.IsTouchEnabled(this))

@@ -370,7 +370,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			return y >= 0 && column >= 0 && column < 7 && row < this.WeeksShown;
 		}
 
-		/// <summary>The activities of the date as they are listed in its cell: holidays, appointments (on each day they cover), then notes;
+		/// <summary>The activities of the date as they are listed in its cell: holidays, appointments (on each logical day they cover), then notes;
 		/// in an owner's area, only that owner's appointments and notes (else only the visible owners'); only the kinds ActivityDisplayStyle shows.</summary>
 		private System.Collections.Generic.List<object> GetActivities(System.DateTime date)
 		{
@@ -383,8 +383,8 @@ namespace Infragistics.Win.UltraWinSchedule
 					if (holiday.StartDate.Date <= date && date <= holiday.EndDate.Date)
 						activities.Add(holiday);
 			if ((shown & ActivityDisplayStyleEnum.Appointments) != 0)
-				foreach (Appointment appointment in info.GetShownAppointments(date, date.AddDays(1)))
-					if ((appointment.StartDateTime.Date == date || appointment.StartDateTime < date && appointment.EndDateTime > date) && (only == null ? ShownOwner(appointment.Owner) : appointment.OwnerKey == only.Key))
+				foreach (Appointment appointment in info.GetAppointmentsOfDay(date))
+					if (only == null ? ShownOwner(appointment.Owner) : appointment.OwnerKey == only.Key)
 						activities.Add(appointment);
 			if ((shown & ActivityDisplayStyleEnum.Notes) != 0)
 				foreach (Note note in info.Notes)

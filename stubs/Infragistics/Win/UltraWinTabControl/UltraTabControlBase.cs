@@ -298,18 +298,18 @@ namespace Infragistics.Win.UltraWinTabControl
 		/// <summary>Set between BeginInit and EndInit (the designer's setup).</summary>
 		private bool initializing;
 
-		/// <summary>Whether the selected tab was taken during the designer's setup: EndInit raises SelectedTabChanged for it.</summary>
+		/// <summary>Whether the selected tab was taken silently (designer's setup, or before creation): EndInit or OnHandleCreated raises SelectedTabChanged for it.</summary>
 		private bool selectedInInit;
 
 		internal void OnTabsChanged()
 		{
 			// During the designer's setup, and before the control is created (tabs added in code while the
-			// form is built), the first tab is taken as the selected one without events (the designer's
-			// setup raises SelectedTabChanged for it at its end).
+			// form is built), the first tab is taken as the selected one without events: SelectedTabChanged
+			// is raised for it at the setup's end, or once the control is created.
 			if (this.selectedTab == null && this.Tabs.Count > 0 && (this.initializing || !this.IsHandleCreated))
 			{
 				this.selectedTab = this.Tabs[0];
-				this.selectedInInit = this.initializing;
+				this.selectedInInit = true;
 			}
 			if (this.selectedTab == null && this.Tabs.Count > 0)
 				this.SelectedTab = this.Tabs[0];
@@ -850,6 +850,8 @@ namespace Infragistics.Win.UltraWinTabControl
 		{
 			base.OnHandleCreated(e);
 			AnimatedImageManager.ImageFrameChanged += this.OnImageFrameChanged;
+			if (!this.initializing)
+				this.RaiseSelectedInInit();
 		}
 
 		protected override void OnHandleDestroyed(EventArgs e)
@@ -1392,6 +1394,11 @@ namespace Infragistics.Win.UltraWinTabControl
 		{
 			this.initializing = false;
 			this.ShowSelectedPage();
+			this.RaiseSelectedInInit();
+		}
+
+		private void RaiseSelectedInInit()
+		{
 			if (this.selectedInInit)
 			{
 				this.selectedInInit = false;

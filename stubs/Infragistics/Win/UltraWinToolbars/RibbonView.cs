@@ -317,6 +317,10 @@ namespace Infragistics.Win.UltraWinToolbars
 			box.Controls.Add(strip);
 			Size stripSize = strip.GetPreferredSize(Size.Empty);
 			strip.Size = stripSize;
+			// Mono lays a strip not yet shown out only when its size changes, and counts a tool's scaled image only once laid out: laid out
+			// here, the strip places its tools (also where the size was already the measured one) and takes the size they need.
+			strip.PerformLayout();
+			stripSize = strip.Size;
 			strip.Top = System.Math.Max(16, (box.Height - stripSize.Height + 10) / 2);
 			box.Width = System.Math.Max(stripSize.Width + 10, TextRenderer.MeasureText(caption, box.Font).Width + 16);
 			return box;

@@ -33,7 +33,8 @@ namespace Infragistics.Win.UltraWinTree
 		public NodeDoubleClickAction NodeDoubleClickAction { get; set; }
 		public TipStyleNode TipStyleNode { get; set; }
 		private DefaultableBoolean multiline;
-		private int maxLabelWidth, maxLabelHeight, nodeSpacingBefore, nodeSpacingAfter;
+		// -1: not set here (the next level up decides; none sets it: no limit, no spacing).
+		private int maxLabelWidth = -1, maxLabelHeight = -1, nodeSpacingBefore = -1, nodeSpacingAfter = -1;
 		public DefaultableBoolean Multiline
 		{
 			get { return this.multiline; }
@@ -119,10 +120,10 @@ namespace Infragistics.Win.UltraWinTree
 		public System.Windows.Forms.Control EditorControl { get; set; }
 
 		public void ResetEditorControl() { this.EditorControl = null; }
-		public void ResetMaxLabelWidth() { this.MaxLabelWidth = 0; }
-		public void ResetMaxLabelHeight() { this.MaxLabelHeight = 0; }
-		public void ResetNodeSpacingBefore() { this.NodeSpacingBefore = 0; }
-		public void ResetNodeSpacingAfter() { this.NodeSpacingAfter = 0; }
+		public void ResetMaxLabelWidth() { this.MaxLabelWidth = -1; }
+		public void ResetMaxLabelHeight() { this.MaxLabelHeight = -1; }
+		public void ResetNodeSpacingBefore() { this.NodeSpacingBefore = -1; }
+		public void ResetNodeSpacingAfter() { this.NodeSpacingAfter = -1; }
 
 		private Appearance activeNodeAppearance;
 

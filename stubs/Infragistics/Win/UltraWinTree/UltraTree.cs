@@ -707,18 +707,30 @@ namespace Infragistics.Win.UltraWinTree
 			return true;
 		}
 
+		/// <summary>Cuts the selected nodes that AllowCut doesn't forbid; where it forbids them all, the clipboard stays as it was.</summary>
 		public void CutSelectedNodes()
 		{
-			this.clipboardNodes = new List<UltraTreeNode>(this.selectedNodes);
+			List<UltraTreeNode> allowed = new List<UltraTreeNode>(this.selectedNodes).FindAll(node => this.Allows(node, o => o.AllowCut));
+			if (allowed.Count == 0)
+				return;
+			this.clipboardNodes = allowed;
 			this.clipboardIsCut = true;
 		}
 
+		/// <summary>Copies the selected nodes that AllowCopy doesn't forbid; where it forbids them all, the clipboard stays as it was.</summary>
 		public void CopySelectedNodes()
 		{
-			this.clipboardNodes = new List<UltraTreeNode>();
-			foreach (UltraTreeNode node in this.selectedNodes)
-				this.clipboardNodes.Add(node.Clone());
+			List<UltraTreeNode> allowed = new List<UltraTreeNode>(this.selectedNodes).FindAll(node => this.Allows(node, o => o.AllowCopy));
+			if (allowed.Count == 0)
+				return;
+			this.clipboardNodes = allowed.ConvertAll(node => node.Clone());
 			this.clipboardIsCut = false;
+		}
+
+		/// <summary>Whether the setting, resolved from the node (its own, its level's, the tree's; the tree's for no node), is other than False.</summary>
+		private bool Allows(UltraTreeNode node, Func<Override, DefaultableBoolean> setting)
+		{
+			return (node != null ? this.ResolveSetting(node, setting, DefaultableBoolean.Default) : setting(this.treeOverride)) != DefaultableBoolean.False;
 		}
 
 		/// <summary>Pastes into the selected node, or at the root when none is selected.</summary>
@@ -727,10 +739,10 @@ namespace Infragistics.Win.UltraWinTree
 			this.PasteNodes(this.selectedNodes.Count > 0 ? this.selectedNodes[0] : null);
 		}
 
-		/// <summary>Pastes into the node, or at the root for null.</summary>
+		/// <summary>Pastes into the node, or at the root for null, where its AllowPaste doesn't forbid it.</summary>
 		public void PasteNodes(UltraTreeNode targetNode)
 		{
-			if (this.clipboardNodes == null)
+			if (this.clipboardNodes == null || !this.Allows(targetNode, o => o.AllowPaste))
 				return;
 
 			TreeNodesCollection target = targetNode != null ? targetNode.Nodes : this.nodes;
@@ -807,10 +819,11 @@ namespace Infragistics.Win.UltraWinTree
 
 		private static void SaveOverride(XmlElement element, Override settings)
 		{
+			Override defaults = new Override();
 			foreach (string name in SavedSettings)
 			{
 				object value = typeof(Override).GetProperty(name).GetValue(settings, null);
-				if (!Equals(value, Activator.CreateInstance(value.GetType())))
+				if (!Equals(value, typeof(Override).GetProperty(name).GetValue(defaults, null)))
 					element.SetAttribute(name, Convert.ToString(value, System.Globalization.CultureInfo.InvariantCulture));
 			}
 		}
@@ -818,10 +831,11 @@ namespace Infragistics.Win.UltraWinTree
 		/// <summary>Sets each kept setting from the element's attribute, or back to its default where the element has none.</summary>
 		private static void LoadOverride(XmlElement element, Override settings)
 		{
+			Override defaults = new Override();
 			foreach (string name in SavedSettings)
 			{
 				System.Reflection.PropertyInfo property = typeof(Override).GetProperty(name);
-				object value = !element.HasAttribute(name) ? Activator.CreateInstance(property.PropertyType)
+				object value = !element.HasAttribute(name) ? property.GetValue(defaults, null)
 					: property.PropertyType.IsEnum ? Enum.Parse(property.PropertyType, element.GetAttribute(name))
 					: Convert.ChangeType(element.GetAttribute(name), property.PropertyType, System.Globalization.CultureInfo.InvariantCulture);
 				property.SetValue(settings, value, null);
@@ -1025,12 +1039,12 @@ namespace Infragistics.Win.UltraWinTree
 
 		private int GetNodeSpacingBefore(UltraTreeNode node)
 		{
-			return Math.Max(0, this.ResolveSetting(node, o => o.NodeSpacingBefore, 0));
+			return Math.Max(0, this.ResolveSetting(node, o => o.NodeSpacingBefore, -1));
 		}
 
 		private int GetNodeSpacingAfter(UltraTreeNode node)
 		{
-			return Math.Max(0, this.ResolveSetting(node, o => o.NodeSpacingAfter, 0));
+			return Math.Max(0, this.ResolveSetting(node, o => o.NodeSpacingAfter, -1));
 		}
 
 		/// <summary>The editor the node shows its text through: its resolved Editor (or its EditorControl's editor) while UseEditor resolves to True, else null.</summary>
@@ -1069,8 +1083,8 @@ namespace Infragistics.Win.UltraWinTree
 				return cellHeight;
 			if (this.ResolveSetting(node, o => o.Multiline, DefaultableBoolean.Default) == DefaultableBoolean.True)
 			{
-				int maxWidth = this.ResolveSetting(node, o => o.MaxLabelWidth, 0);
-				int maxHeight = this.ResolveSetting(node, o => o.MaxLabelHeight, 0);
+				int maxWidth = this.ResolveSetting(node, o => o.MaxLabelWidth, -1);
+				int maxHeight = this.ResolveSetting(node, o => o.MaxLabelHeight, -1);
 				Size size = TextRenderer.MeasureText(this.GetLabelText(node), this.Font, new Size(maxWidth > 0 ? maxWidth : int.MaxValue, 0), TextFormatFlags.WordBreak | TextFormatFlags.NoPrefix);
 				int height = size.Height + 4;
 				return Math.Max(this.NodeHeight, maxHeight > 0 ? Math.Min(height, maxHeight) : height);
@@ -1543,7 +1557,7 @@ namespace Infragistics.Win.UltraWinTree
 					cellsWidth += place.LabelWidth + place.CellWidth + CellGap;
 				return new Rectangle(textX, top, cellsWidth, height);
 			}
-			int maxWidth = this.ResolveSetting(node, o => o.MaxLabelWidth, 0);
+			int maxWidth = this.ResolveSetting(node, o => o.MaxLabelWidth, -1);
 			bool multiline = this.ResolveSetting(node, o => o.Multiline, DefaultableBoolean.Default) == DefaultableBoolean.True;
 			Size textSize;
 			using (Font font = this.CreateNodeFont(node))
@@ -1883,17 +1897,13 @@ namespace Infragistics.Win.UltraWinTree
 				e.Handled = this.BeginLabelEdit(this.activeNode);
 			else if (e.Control && (e.KeyCode == Keys.X || e.KeyCode == Keys.C) && this.selectedNodes.Count > 0)
 			{
-				bool cut = e.KeyCode == Keys.X;
-				foreach (UltraTreeNode node in this.selectedNodes)
-					if (this.ResolveSetting(node, o => cut ? o.AllowCut : o.AllowCopy, DefaultableBoolean.Default) == DefaultableBoolean.False)
-						return;
-				if (cut)
+				if (e.KeyCode == Keys.X)
 					this.CutSelectedNodes();
 				else
 					this.CopySelectedNodes();
 				e.Handled = true;
 			}
-			else if (e.Control && e.KeyCode == Keys.V && this.activeNode != null && this.ResolveSetting(this.activeNode, o => o.AllowPaste, DefaultableBoolean.Default) != DefaultableBoolean.False)
+			else if (e.Control && e.KeyCode == Keys.V && this.activeNode != null)
 			{
 				this.PasteNodes(this.activeNode);
 				e.Handled = true;
