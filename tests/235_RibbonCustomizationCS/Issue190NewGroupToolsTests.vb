@@ -4,7 +4,7 @@ Imports Infragistics.Win.UltraWinToolbars
 Imports Ribbon_Customization_CS
 Imports Xunit
 
-''' <summary>Issue 235: a new tab's new group shows the tools put in it (Paste and Cut), whether or not Resizing Demo, which also holds them, is hidden; a click on Paste runs it.</summary>
+''' <summary>Issue 190 (235): a new tab's new group shows the tools put in it (Paste and Cut), whether or not Resizing Demo, which also holds them, is hidden; a click on Paste runs it.</summary>
 Public Class Issue190NewGroupToolsTests
 
     Private Shared Function All(root As Control) As Control()
