@@ -119,9 +119,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (this.hScrollOffset == 0 || cellBounds.Width >= column.Width)
 				return cellBounds;
 			int saved = this.hScrollOffset;
-			this.hScrollOffset = 0;
-			Rectangle whole = this.GetCellBounds(column.Band, cellBounds.Y).Find(k => k.Key == column).Value;
-			this.hScrollOffset = saved;
+			Rectangle whole = this.UnscrolledCellBounds(column.Band, cellBounds.Y, true).Find(k => k.Key == column).Value;
 			return whole.X - saved < cellBounds.X && whole.Width > cellBounds.Width ? new Rectangle(whole.X - saved, cellBounds.Y, whole.Width, cellBounds.Height) : cellBounds;
 		}
 

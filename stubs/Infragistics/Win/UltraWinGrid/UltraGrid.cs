@@ -1246,11 +1246,17 @@ namespace Infragistics.Win.UltraWinGrid
 			if ((sizing != RowSizing.AutoFixed && sizing != RowSizing.AutoFree) || !band.Columns.Cast<UltraGridColumn>().Any(c => c.CellMultiLineResolved == DefaultableBoolean.True))
 				return new List<KeyValuePair<UltraGridColumn, Rectangle>>();
 			// Measured on the cells' full widths: scrolled sideways, a cell under the left (or a right fixed) edge shows only in part.
+			return this.UnscrolledCellBounds(band, 0, false).Where(c => c.Key.CellMultiLineResolved == DefaultableBoolean.True).ToList();
+		}
+
+		/// <summary>GetCellBounds as the line lies unscrolled (no sideways scroll): each cell at its full width and its unmoved place.</summary>
+		private List<KeyValuePair<UltraGridColumn, Rectangle>> UnscrolledCellBounds(UltraGridBand band, int y, bool pinRight)
+		{
 			int saved = this.hScrollOffset;
 			this.hScrollOffset = 0;
-			List<KeyValuePair<UltraGridColumn, Rectangle>> cells = this.GetCellBounds(band, 0, false).Where(c => c.Key.CellMultiLineResolved == DefaultableBoolean.True).ToList();
+			List<KeyValuePair<UltraGridColumn, Rectangle>> bounds = this.GetCellBounds(band, y, pinRight);
 			this.hScrollOffset = saved;
-			return cells;
+			return bounds;
 		}
 
 		/// <summary>The rows' heights in the lines last laid out (RowHeight).</summary>
@@ -1561,9 +1567,7 @@ namespace Infragistics.Win.UltraWinGrid
 		internal void ScrollColumnIntoView(UltraGridColumn column, bool leftAlign)
 		{
 			int saved = this.hScrollOffset;
-			this.hScrollOffset = 0;
-			List<KeyValuePair<UltraGridColumn, Rectangle>> all = this.GetCellBounds(column.Band, 0, false);
-			this.hScrollOffset = saved;
+			List<KeyValuePair<UltraGridColumn, Rectangle>> all = this.UnscrolledCellBounds(column.Band, 0, false);
 			int index = all.FindIndex(k => k.Key == column);
 			// A fixed column shows at any scroll; the others show between the columns fixed on the left and those fixed on the right.
 			if (index < 0 || this.IsFixedColumn(column))
