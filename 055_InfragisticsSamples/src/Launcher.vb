@@ -28,6 +28,18 @@ Friend Module Launcher
             shown.Show()
             Return shown
         End If
+        If TypeOf piece Is ErrorDialogWindow Then
+            ' A dialog, as 028 opens it: its OK and Cancel buttons close it through their DialogResult.
+            shown.ShowDialog(owner)
+            shown.Dispose()
+            Return shown
+        End If
+        If TypeOf piece Is AppearancePicker Then
+            ' Opened as 354 opens it: ShowMe puts the appearance to edit in its grid and names it in the caption.
+            shown.Owner = owner
+            CType(piece, AppearancePicker).ShowMe(New Infragistics.Win.Appearance(), "Appearance")
+            Return shown
+        End If
         If shown Is Nothing Then
             shown = New Form With {.Text = pieceType.Name, .ClientSize = New Size(800, 600)}
             piece.Dock = DockStyle.Fill

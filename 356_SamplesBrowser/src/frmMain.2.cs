@@ -275,9 +275,9 @@ namespace SamplesBrowser
             // ---------------------
             treFilter.Override.HotTracking = Infragistics.Win.DefaultableBoolean.False;
 
-            // NodeStyle: "Standard" looks the best for the filter
+            // NodeStyle: "Synchronized" check boxes, a group's check carried to its entries
             // ----------------------------------------------------------------------
-            treFilter.Override.NodeStyle = NodeStyle.Standard;
+            treFilter.Override.NodeStyle = NodeStyle.Synchronized;
 
             treFilter.DisplayStyle = UltraTreeDisplayStyle.WindowsVista;
 

@@ -99,7 +99,7 @@ namespace Infragistics.Win
 			return true;
 		}
 
-		/// <summary>Up and Down move in the shown list, Enter picks, Escape closes.</summary>
+		/// <summary>Up and Down move in the shown list (the marked item's text goes into the owner, the list stays open), Enter picks, Escape closes.</summary>
 		public bool KeyDown(Keys key)
 		{
 			if (!this.IsShown)
@@ -107,10 +107,10 @@ namespace Infragistics.Win
 			switch (key)
 			{
 				case Keys.Down:
-					this.list.SelectedIndex = Math.Min(this.list.Items.Count - 1, this.list.SelectedIndex + 1);
+					this.Mark(Math.Min(this.list.Items.Count - 1, this.list.SelectedIndex + 1));
 					return true;
 				case Keys.Up:
-					this.list.SelectedIndex = Math.Max(0, this.list.SelectedIndex - 1);
+					this.Mark(Math.Max(0, this.list.SelectedIndex - 1));
 					return true;
 				case Keys.Enter:
 					if (this.list.SelectedIndex >= 0)
@@ -148,6 +148,14 @@ namespace Infragistics.Win
 				this.list.Parent.Controls.Remove(this.list);
 			this.list.Dispose();
 			this.list = null;
+		}
+
+		/// <summary>Marks the item and gives the owner its text; the typed text still filters and highlights the list.</summary>
+		private void Mark(int index)
+		{
+			this.list.SelectedIndex = index;
+			string text = (string)this.list.SelectedItem;
+			this.setText(text, text.Length);
 		}
 
 		private void Pick(string text)

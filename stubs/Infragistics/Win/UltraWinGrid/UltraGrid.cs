@@ -289,10 +289,22 @@ namespace Infragistics.Win.UltraWinGrid
 				// Tab from the last cell of the last row goes on to the add row (of rows that aren't a group's).
 				else if (action == UltraGridAction.NextCellByTab && column == lastColumn && next == null && cell.Row.ListObject != null && cell.Row.ParentCollection != null && cell.Row.ParentCollection.GroupSource == null && addNew != AllowAddNew.No && addNew != AllowAddNew.Yes)
 					target = (cell.Row.ParentCollection.AddRow ?? cell.Row.ParentCollection.TemplateAddRow).Cells[columns[0]];
-				else if (action == UltraGridAction.NextCell || action == UltraGridAction.NextCellByTab)
-					target = column < lastColumn ? cell.Row.Cells[columns[column + 1]] : next == null ? null : next.Cells[columns[0]];
-				else if (action == UltraGridAction.PrevCell || action == UltraGridAction.PrevCellByTab)
-					target = column > 0 ? cell.Row.Cells[columns[column - 1]] : previous == null ? null : previous.Cells[columns[lastColumn]];
+				else if (action == UltraGridAction.NextCell || action == UltraGridAction.NextCellByTab || action == UltraGridAction.PrevCell || action == UltraGridAction.PrevCellByTab)
+				{
+					int step = action == UltraGridAction.NextCell || action == UltraGridAction.NextCellByTab ? 1 : -1;
+					if (column + step >= 0 && column + step <= lastColumn)
+						target = cell.Row.Cells[columns[column + step]];
+					else
+					{
+						// Past the row's end the next (previous) row is the one the grid shows below (above) it, child rows included; its band's first (last) shown cell.
+						List<UltraGridRow> shown = this.ShownLineRows(this.GetLines()).Where(r => r.ListObject != null || IsTemplateRow(r)).ToList();
+						int at = shown.IndexOf(cell.Row);
+						UltraGridRow row = at < 0 ? (step > 0 ? next : previous) : at + step >= 0 && at + step < shown.Count ? shown[at + step] : null;
+						List<UltraGridColumn> rowColumns = row == null ? null : this.CellOrder(row.Band);
+						if (row != null && rowColumns.Count > 0)
+							target = row.Cells[rowColumns[step > 0 ? 0 : rowColumns.Count - 1]];
+					}
+				}
 				else if (action == UltraGridAction.AboveCell)
 					target = previous == null ? null : previous.Cells[cell.Column];
 				else if (action == UltraGridAction.BelowCell)

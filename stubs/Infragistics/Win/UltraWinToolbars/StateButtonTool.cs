@@ -15,13 +15,20 @@ namespace Infragistics.Win.UltraWinToolbars
 
 		private bool isChecked;
 
-		/// <summary>Whether the button is down; a change shows where the manager shows the tool.</summary>
+		/// <summary>Whether the button is down; checking a tool of an option set unchecks the set's other tools; a change shows where the manager shows the tool.</summary>
 		public bool Checked
 		{
 			get { return this.isChecked; }
 			set
 			{
 				this.isChecked = value;
+				if (value && this.ToolbarsManager != null && this.OptionSetKey != null && this.ToolbarsManager.OptionSets.Exists(this.OptionSetKey))
+					foreach (ToolBase other in this.ToolbarsManager.Tools)
+					{
+						StateButtonTool otherButton = other as StateButtonTool;
+						if (otherButton != null && otherButton.Key != this.Key && otherButton.OptionSetKey == this.OptionSetKey)
+							otherButton.Checked = false;
+					}
 				if (this.ToolbarsManager != null)
 					this.ToolbarsManager.RequestRefresh();
 			}

@@ -69,10 +69,17 @@ namespace Infragistics.Win.UltraWinToolbars
 				e.Graphics.DrawLine(edge, 0, this.Height - 1, this.Width, this.Height - 1);
 		}
 
-		/// <summary>The toolbar's element is drawn after its tools, so a filter can draw over it.</summary>
+		/// <summary>The toolbar's element is drawn after its tools, so a filter can draw over it; a checked state button is framed (a menu-bar item draws no check).</summary>
 		protected override void OnPaint(PaintEventArgs e)
 		{
 			base.OnPaint(e);
+			foreach (ToolStripItem item in this.Items)
+				if (item.Visible && item is ToolStripMenuItem && ((ToolStripMenuItem)item).Checked)
+					using (Brush shade = new SolidBrush(Color.FromArgb(64, SystemColors.Highlight)))
+					{
+						e.Graphics.FillRectangle(shade, item.Bounds);
+						e.Graphics.DrawRectangle(SystemPens.Highlight, item.Bounds.X, item.Bounds.Y, item.Bounds.Width - 1, item.Bounds.Height - 1);
+					}
 			this.element.Rect = this.ClientRectangle;
 			this.FilterDraws(DrawPhase.AfterDrawElement, this.element, e.Graphics);
 		}

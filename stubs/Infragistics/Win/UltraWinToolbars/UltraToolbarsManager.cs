@@ -515,22 +515,9 @@ namespace Infragistics.Win.UltraWinToolbars
 		private void ToggleStateButton(StateButtonTool tool)
 		{
 			OptionSet optionSet = tool.OptionSetKey != null ? this.optionSets[tool.OptionSetKey] : null;
-			if (optionSet == null)
-			{
+			// The checked tool of a set that doesn't allow all up stays checked; checking a tool of a set unchecks the set's others (Checked does it).
+			if (optionSet == null || optionSet.AllowAllUp || !tool.Checked)
 				tool.Checked = !tool.Checked;
-				return;
-			}
-			if (tool.Checked && !optionSet.AllowAllUp)
-				return;
-			tool.Checked = !tool.Checked;
-			if (!tool.Checked)
-				return;
-			foreach (ToolBase other in this.tools)
-			{
-				StateButtonTool otherButton = other as StateButtonTool;
-				if (otherButton != null && otherButton != tool && otherButton.OptionSetKey == tool.OptionSetKey)
-					otherButton.Checked = false;
-			}
 		}
 
 		/// <summary>The control with the name among the controls of the container the manager docks in.</summary>

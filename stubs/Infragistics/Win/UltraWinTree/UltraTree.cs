@@ -727,7 +727,7 @@ namespace Infragistics.Win.UltraWinTree
 			this.clipboardIsCut = false;
 		}
 
-		/// <summary>Whether the setting, resolved from the node (its own, its level's, the tree's; the tree's for no node), is other than False.</summary>
+		/// <summary>Whether the setting, resolved from the node (its own, its nodes collection's, its level's, the tree's; the tree's for no node), is other than False.</summary>
 		private bool Allows(UltraTreeNode node, Func<Override, DefaultableBoolean> setting)
 		{
 			return (node != null ? this.ResolveSetting(node, setting, DefaultableBoolean.Default) : setting(this.treeOverride)) != DefaultableBoolean.False;
@@ -1608,12 +1608,12 @@ namespace Infragistics.Win.UltraWinTree
 				&& (show == ShowEditorButtons.Always || show == ShowEditorButtons.ActiveAndHotTracked && (node == this.activeNode || node == this.hotNode));
 		}
 
-		/// <summary>The node's resolved appearance: its own, its level's, then the tree's node appearance (before it, the hot-tracking appearance for the node under the mouse where HotTracking resolves to True, the selected, active and expanded appearances of a node in that state).</summary>
+		/// <summary>The node's resolved appearance: its own, its nodes collection's, its level's, then the tree's node appearance (before it, the hot-tracking appearance for the node under the mouse where HotTracking resolves to True, the selected, active and expanded appearances of a node in that state).</summary>
 		internal void ResolveNodeAppearance(UltraTreeNode node, ref AppearanceData appearance, ref AppearancePropFlags requestedProps)
 		{
 			Override levelOverride = this.nodeLevelOverrides.Find(node.Level);
 			bool hot = node == this.hotNode && this.ResolveSetting(node, o => o.HotTracking, DefaultableBoolean.Default) == DefaultableBoolean.True;
-			Override[] overrides = { node.HasOverride ? node.Override : null, levelOverride, this.treeOverride };
+			Override[] overrides = { node.HasOverride ? node.Override : null, node.ParentNodesCollection != null ? node.ParentNodesCollection.OwnOverride : null, levelOverride, this.treeOverride };
 			foreach (Override o in overrides)
 			{
 				if (o == null)
@@ -1957,11 +1957,11 @@ namespace Infragistics.Win.UltraWinTree
 			return e.Cancel;
 		}
 
-		/// <summary>A node shows a check box (an option button for the OptionButton style) once a check state was set on it, or while its resolved NodeStyle is a check box, synchronized or option button style.</summary>
+		/// <summary>A node shows a check box (an option button for the OptionButton style) while its resolved NodeStyle is a check box, synchronized or option button style; its check state is kept under other styles.</summary>
 		private bool ShowsCheck(UltraTreeNode node)
 		{
 			NodeStyle style = this.ResolveSetting(node, o => o.NodeStyle, NodeStyle.Default);
-			return node.HasCheckedState || style == NodeStyle.CheckBox || style == NodeStyle.CheckBoxTriState || style == NodeStyle.OptionButton || style == NodeStyle.Synchronized;
+			return style == NodeStyle.CheckBox || style == NodeStyle.CheckBoxTriState || style == NodeStyle.OptionButton || style == NodeStyle.Synchronized;
 		}
 
 		private Rectangle GetCheckBoxBounds(UltraTreeNode node)
@@ -1970,10 +1970,10 @@ namespace Infragistics.Win.UltraWinTree
 			return this.ShowsCheck(node) ? new Rectangle(line.X + NodeIndent, line.Y + (line.Height - this.CheckSize) / 2, this.CheckSize, this.CheckSize) : Rectangle.Empty;
 		}
 
-		/// <summary>The node's own setting, then its level's, then the tree's.</summary>
+		/// <summary>The node's own setting, then its nodes collection's, its level's, then the tree's.</summary>
 		internal T ResolveSetting<T>(UltraTreeNode node, Func<Override, T> setting, T defaultValue)
 		{
-			foreach (Override o in new[] { node.HasOverride ? node.Override : null, this.nodeLevelOverrides.Find(node.Level), this.treeOverride })
+			foreach (Override o in new[] { node.HasOverride ? node.Override : null, node.ParentNodesCollection != null ? node.ParentNodesCollection.OwnOverride : null, this.nodeLevelOverrides.Find(node.Level), this.treeOverride })
 			{
 				if (o != null && !Equals(setting(o), defaultValue))
 					return setting(o);

@@ -241,10 +241,7 @@ namespace Infragistics.Win.UltraWinTree
 				bool own = style == NodeStyle.CheckBox || style == NodeStyle.CheckBoxTriState || style == NodeStyle.OptionButton;
 				List<UltraTreeNode> affected = new List<UltraTreeNode>();
 				if (own)
-				{
 					this.checkedState = value;
-					this.HasCheckedState = true;
-				}
 				else
 					this.SetCheckedState(value, affected);
 				affected.Insert(0, this);
@@ -262,13 +259,9 @@ namespace Infragistics.Win.UltraWinTree
 			}
 		}
 
-		/// <summary>True once a check state was set on the node (or carried to it); the tree then draws its check box.</summary>
-		internal bool HasCheckedState { get; private set; }
-
 		private void SetCheckedState(CheckState value, List<UltraTreeNode> affected)
 		{
 			this.checkedState = value;
-			this.HasCheckedState = true;
 			if (value == CheckState.Indeterminate || this.nodes == null)
 				return;
 
@@ -348,7 +341,7 @@ namespace Infragistics.Win.UltraWinTree
 				this.Control.Invalidate();
 		}
 
-		/// <summary>Fills the asked-for settings from the node's appearances (its own, its level's, the tree's; the selected appearance first while selected).</summary>
+		/// <summary>Fills the asked-for settings from the node's appearances (its own, its nodes collection's, its level's, the tree's; the selected appearance first while selected).</summary>
 		public void ResolveAppearance(ref AppearanceData appearance, ref AppearancePropFlags requestedProps)
 		{
 			UltraTree tree = this.Control;

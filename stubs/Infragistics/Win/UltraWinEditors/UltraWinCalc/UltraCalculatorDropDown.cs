@@ -121,6 +121,14 @@ namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
 		private UltraCalculator calculator;
 		private ToolStripDropDown calculatorDropDown;
 
+		/// <summary>The drop-down (with its calculator) goes with the control.</summary>
+		protected override void Dispose(bool disposing)
+		{
+			if (disposing && this.calculatorDropDown != null)
+				this.calculatorDropDown.Dispose();
+			base.Dispose(disposing);
+		}
+
 		/// <summary>Drops a calculator down under the control, starting from the number shown; its "=" (or Enter) puts the result in the control and closes it.</summary>
 		private void ShowCalculator()
 		{
