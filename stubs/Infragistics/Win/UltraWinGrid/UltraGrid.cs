@@ -297,7 +297,7 @@ namespace Infragistics.Win.UltraWinGrid
 					else
 					{
 						// Past the row's end the next (previous) row is the one the grid shows below (above) it, child rows included; its band's first (last) shown cell.
-						List<UltraGridRow> shown = this.ShownLineRows(this.GetLines()).Where(r => r.ListObject != null || IsTemplateRow(r)).ToList();
+						List<UltraGridRow> shown = this.ShownDataRows();
 						int at = shown.IndexOf(cell.Row);
 						UltraGridRow row = at < 0 ? (step > 0 ? next : previous) : at + step >= 0 && at + step < shown.Count ? shown[at + step] : null;
 						List<UltraGridColumn> rowColumns = row == null ? null : this.CellOrder(row.Band);
@@ -3126,6 +3126,12 @@ namespace Infragistics.Win.UltraWinGrid
 			this.Invalidate();
 		}
 
+		/// <summary>The data and template add rows in the order the grid shows them (child rows under their expanded parents).</summary>
+		private List<UltraGridRow> ShownDataRows()
+		{
+			return this.ShownLineRows(this.GetLines()).Where(r => r.ListObject != null || IsTemplateRow(r)).ToList();
+		}
+
 		/// <summary>Makes the shown data row that many rows below (or above) the active row active; the active cell follows in its column.</summary>
 		private void MoveActiveRow(int step)
 		{
@@ -3136,7 +3142,7 @@ namespace Infragistics.Win.UltraWinGrid
 				added.HasPendingUpdate = false;
 				added.Update();
 			}
-			List<UltraGridRow> shown = this.ShownLineRows(this.GetLines()).Where(r => r.ListObject != null || IsTemplateRow(r)).ToList();
+			List<UltraGridRow> shown = this.ShownDataRows();
 			if (shown.Count == 0)
 				return;
 			int index = this.ActiveRow == null ? -1 : shown.IndexOf(this.ActiveRow);

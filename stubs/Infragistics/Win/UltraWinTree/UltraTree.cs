@@ -1611,9 +1611,8 @@ namespace Infragistics.Win.UltraWinTree
 		/// <summary>The node's resolved appearance: its own, its nodes collection's, its level's, then the tree's node appearance (before it, the hot-tracking appearance for the node under the mouse where HotTracking resolves to True, the selected, active and expanded appearances of a node in that state).</summary>
 		internal void ResolveNodeAppearance(UltraTreeNode node, ref AppearanceData appearance, ref AppearancePropFlags requestedProps)
 		{
-			Override levelOverride = this.nodeLevelOverrides.Find(node.Level);
 			bool hot = node == this.hotNode && this.ResolveSetting(node, o => o.HotTracking, DefaultableBoolean.Default) == DefaultableBoolean.True;
-			Override[] overrides = { node.HasOverride ? node.Override : null, node.ParentNodesCollection != null ? node.ParentNodesCollection.OwnOverride : null, levelOverride, this.treeOverride };
+			Override[] overrides = this.OverridesOf(node);
 			foreach (Override o in overrides)
 			{
 				if (o == null)
@@ -1970,10 +1969,16 @@ namespace Infragistics.Win.UltraWinTree
 			return this.ShowsCheck(node) ? new Rectangle(line.X + NodeIndent, line.Y + (line.Height - this.CheckSize) / 2, this.CheckSize, this.CheckSize) : Rectangle.Empty;
 		}
 
+		/// <summary>The overrides a node's settings and appearances resolve from, first to last: its own, its nodes collection's, its level's, the tree's (null where not made).</summary>
+		private Override[] OverridesOf(UltraTreeNode node)
+		{
+			return new[] { node.HasOverride ? node.Override : null, node.ParentNodesCollection != null ? node.ParentNodesCollection.OwnOverride : null, this.nodeLevelOverrides.Find(node.Level), this.treeOverride };
+		}
+
 		/// <summary>The node's own setting, then its nodes collection's, its level's, then the tree's.</summary>
 		internal T ResolveSetting<T>(UltraTreeNode node, Func<Override, T> setting, T defaultValue)
 		{
-			foreach (Override o in new[] { node.HasOverride ? node.Override : null, node.ParentNodesCollection != null ? node.ParentNodesCollection.OwnOverride : null, this.nodeLevelOverrides.Find(node.Level), this.treeOverride })
+			foreach (Override o in this.OverridesOf(node))
 			{
 				if (o != null && !Equals(setting(o), defaultValue))
 					return setting(o);
