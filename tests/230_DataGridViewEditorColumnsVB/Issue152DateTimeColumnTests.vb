@@ -54,6 +54,9 @@ Public Class Issue152DateTimeColumnTests
             walk(view.UIElement)
             Dim r = days.Single(Function(d) d.Date = New Date(2030, 11, 5) AndAlso Not d.IsTrailingDay).Rect
             Raise(view, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0))
+            ' Issue 198: the closed drop-down lets go of the keyboard and the editor has it back, so that Tab goes on.
+            Assert.Null(GetType(Application).GetProperty("KeyboardCapture", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing))
+            Assert.True(editor.Focused)
             Assert.True(grid.EndEdit())
             Assert.Equal(New Date(2030, 11, 5), cell.Value)
         Finally

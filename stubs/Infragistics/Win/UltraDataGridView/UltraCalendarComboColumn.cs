@@ -25,6 +25,14 @@ namespace Infragistics.Win.UltraDataGridView
 			{
 				((CalendarEditingControl)this.DataGridView.EditingControl).Start(this.GetValue(rowIndex));
 			}
+
+			/// <summary>An emptied date is stored as the cell's null (Mono's cell would read the empty text as DateTime.MinValue).</summary>
+			public override object ParseFormattedValue(object formattedValue, DataGridViewCellStyle cellStyle, System.ComponentModel.TypeConverter formattedValueTypeConverter, System.ComponentModel.TypeConverter valueTypeConverter)
+			{
+				if (string.IsNullOrEmpty(formattedValue as string))
+					return cellStyle.DataSourceNullValue;
+				return base.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter);
+			}
 		}
 
 		/// <summary>The calendar combo in the cell being edited: its date, as text, is the cell's edited value.</summary>
@@ -32,10 +40,12 @@ namespace Infragistics.Win.UltraDataGridView
 		{
 			private bool starting;
 
-			/// <summary>Shows the cell's date (empty while it has none) without marking the cell changed.</summary>
+			/// <summary>Shows the cell's date (empty while it has none, a date typed or picked then starting from today) without marking the cell changed.</summary>
 			public void Start(object value)
 			{
 				this.starting = true;
+				if (value == null || value is DBNull)
+					this.Value = DateTime.Today;
 				this.Value = value;
 				this.starting = false;
 			}

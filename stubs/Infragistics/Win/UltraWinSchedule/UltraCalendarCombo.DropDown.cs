@@ -83,9 +83,17 @@ namespace Infragistics.Win.UltraWinSchedule
 		private void ToggleDropDown()
 		{
 			if (this.dropDown != null && this.dropDown.Visible)
-				this.dropDown.Close();
+				this.CloseDropDown();
 			else
 				this.ShowDropDown();
+		}
+
+		/// <summary>Closes the drop-down as its Escape closes it, which lets go of the keyboard (after Mono's Close() the hidden drop-down still takes every key).</summary>
+		private void CloseDropDown()
+		{
+			Message escape = Message.Create(this.dropDown.Handle, 0x100, (IntPtr)Keys.Escape, IntPtr.Zero);
+			if (!this.dropDown.PreProcessMessage(ref escape))
+				this.dropDown.Close();
 		}
 
 		/// <summary>The days a pick of the date selects by DateSelectionType: the day, its week or its month.</summary>
@@ -173,8 +181,11 @@ namespace Infragistics.Win.UltraWinSchedule
 			ToolStripControlHost host = new ToolStripControlHost(panel) { Margin = Padding.Empty, Padding = Padding.Empty, AutoSize = false, Size = panel.Size };
 			this.dropDown.Items.Add(host);
 			ToolStripDropDown closing = this.dropDown;
-			this.dropDown.Closed += delegate
+			this.dropDown.Closed += (sender, e) =>
 			{
+				// Closed by a pick or a key, it gives the keyboard back to the combo (a click elsewhere keeps it where it went).
+				if (e.CloseReason != ToolStripDropDownCloseReason.AppClicked && this.CanFocus)
+					this.Focus();
 				if (this.dropDown == closing)
 				{
 					this.dropDown = null;
@@ -207,7 +218,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			this.pickedLast = last;
 			this.Value = first;
 			if (this.AutoCloseUp && this.dropDown != null)
-				this.dropDown.Close();
+				this.CloseDropDown();
 			else if (this.dropDownView != null)
 				this.dropDownView.Invalidate();
 		}
@@ -223,7 +234,7 @@ namespace Infragistics.Win.UltraWinSchedule
 			if (!this.ReadOnly)
 				this.Value = date;
 			if (this.dropDown != null)
-				this.dropDown.Close();
+				this.CloseDropDown();
 		}
 	}
 }

@@ -87,12 +87,14 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		public event MdiTabGroupEventHandler SplitterDragged;
 		public event MdiTabEventHandler TabActivated;
 
-		/// <summary>Saves the settings and, for each MDI child of the MdiParent, whether it is visible, the PersistedInfo its StoreTab handler gives it (as text) and the tab group (counted among the groups holding tabs: nested groups come back unnested) and place its tab shows in; then the groups' orientation and extents.</summary>
+		/// <summary>Saves the settings (the manager's, with its tab and tab group settings: WriteSettings) and, for each MDI child of the MdiParent, whether it is visible, the PersistedInfo its StoreTab handler gives it (as text), its tab's own settings and the tab group (counted among the groups holding tabs: nested groups come back unnested) and place its tab shows in; then the groups' orientation, extents and settings.</summary>
 		public void SaveAsBinary(System.IO.Stream stream)
 		{
 			System.IO.BinaryWriter writer = new System.IO.BinaryWriter(stream);
-			writer.Write(this.Enabled);
+			// 1 = Enabled, 2 = the settings follow (earlier layouts wrote a bool here: 0 or 1).
+			writer.Write((byte)(this.Enabled ? 3 : 2));
 			writer.Write((int)this.ViewStyle);
+			WriteSettings(writer, this);
 			Form[] children = this.MdiParent != null ? this.MdiParent.MdiChildren : new Form[0];
 			writer.Write(children.Length);
 			List<MdiTabGroup> groups = this.Leaves();
@@ -104,8 +106,8 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 					this.StoreTab(this, new StoreTabEventArgs(tab));
 				MdiTab shown = this.TabFromForm(children[i]);
 				MdiTabGroup group = shown != null ? shown.TabGroup : null;
-				// One byte per tab: 1 = PersistedInfo follows, 2 = the form was hidden, 4 = its group's index and its place there follow (earlier layouts wrote a bool here: 0 or 1).
-				writer.Write((byte)((tab.PersistedInfo != null ? 1 : 0) | (children[i].Visible ? 0 : 2) | (group != null ? 4 : 0)));
+				// One byte per tab: 1 = PersistedInfo follows, 2 = the form was hidden, 4 = its group's index and its place there follow, 8 = the tab's settings follow (earlier layouts wrote a bool here: 0 or 1).
+				writer.Write((byte)((tab.PersistedInfo != null ? 1 : 0) | (children[i].Visible ? 0 : 2) | (group != null ? 4 : 0) | (shown != null ? 8 : 0)));
 				if (tab.PersistedInfo != null)
 					writer.Write(tab.PersistedInfo.ToString());
 				if (group != null)
@@ -114,6 +116,8 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 					writer.Write(shown.Index);
 					grouped = true;
 				}
+				if (shown != null)
+					WriteSettings(writer, shown);
 			}
 			if (grouped)
 			{
@@ -121,16 +125,21 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 				writer.Write(groups.Count);
 				foreach (MdiTabGroup group in groups)
 					writer.Write(group.Extent);
+				foreach (MdiTabGroup group in groups)
+					WriteSettings(writer, group);
 			}
 			writer.Flush();
 		}
 
-		/// <summary>Loads what SaveAsBinary saved, raising RestoreTab for each saved tab (WasVisible tells whether its form was visible); a restored form shown meanwhile gets its tab in its saved group, and the groups get back their order of tabs, orientation and extents.</summary>
+		/// <summary>Loads what SaveAsBinary saved, raising RestoreTab for each saved tab (WasVisible tells whether its form was visible); a restored form shown meanwhile gets its tab in its saved group and its tab its settings, and the groups get back their order of tabs, orientation, extents and settings (a layout saved before settings were kept leaves them as they are).</summary>
 		public void LoadFromBinary(System.IO.Stream stream)
 		{
 			System.IO.BinaryReader reader = new System.IO.BinaryReader(stream);
-			this.Enabled = reader.ReadBoolean();
+			byte saved = reader.ReadByte();
+			this.Enabled = (saved & 1) != 0;
 			this.ViewStyle = (ViewStyle)reader.ReadInt32();
+			if ((saved & 2) != 0)
+				ReadSettings(reader, this);
 			int count = reader.ReadInt32();
 			List<SavedPlace> places = new List<SavedPlace>();
 			this.restoredGroups = new Dictionary<int, MdiTabGroup>();
@@ -162,6 +171,8 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 					}
 					tab.Form = args.Form;
 					place.Form = args.Form;
+					if ((flags & 8) != 0)
+						ReadSettings(reader, (object)this.TabFromForm(args.Form) ?? tab);
 					if (place.Group >= 0)
 						places.Add(place);
 				}
@@ -173,6 +184,11 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 						extents[i] = reader.ReadInt32();
 					foreach (KeyValuePair<int, MdiTabGroup> pair in this.restoredGroups)
 						pair.Value.Extent = pair.Key < extents.Length ? extents[pair.Key] : 0;
+					for (int i = 0; i < extents.Length && (saved & 2) != 0; i++)
+					{
+						MdiTabGroup group;
+						ReadSettings(reader, this.restoredGroups.TryGetValue(i, out group) ? group : new MdiTabGroup());
+					}
 					// Each group's tabs in their saved order.
 					places.Sort((x, y) => x.Index.CompareTo(y.Index));
 					foreach (SavedPlace place in places)
@@ -191,6 +207,47 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			{
 				this.restoredGroups = null;
 				this.EndUpdate();
+			}
+		}
+
+		/// <summary>
+		/// Writes the settings of the manager, a tab group or a tab: each public setting that differs from a new one's, by name, as
+		/// invariant text, and by name the settings of each appearance, its font data and the tab or tab group settings it holds
+		/// (which ReadSettings tells apart by the property); an empty name ends them. Images and other references are not kept.
+		/// </summary>
+		private static void WriteSettings(System.IO.BinaryWriter writer, object settings)
+		{
+			object defaults = System.Activator.CreateInstance(settings.GetType());
+			foreach (System.Reflection.PropertyInfo property in settings.GetType().GetProperties())
+			{
+				object value = property.GetValue(settings, null);
+				TypeConverter converter = TypeDescriptor.GetConverter(property.PropertyType);
+				if (property.GetSetMethod() == null && (value is AppearanceBase || value is FontData || value is MdiTabSettings || value is MdiTabGroupSettings))
+				{
+					writer.Write(property.Name);
+					WriteSettings(writer, value);
+				}
+				else if (property.GetSetMethod() != null && (property.PropertyType.IsValueType || value is string) && !Equals(value, property.GetValue(defaults, null))
+					&& (value is DefaultableInteger || converter.CanConvertFrom(typeof(string))))
+				{
+					writer.Write(property.Name);
+					writer.Write(value is DefaultableInteger ? ((DefaultableInteger)value).Value.ToString(System.Globalization.CultureInfo.InvariantCulture) : converter.ConvertToInvariantString(value));
+				}
+			}
+			writer.Write(string.Empty);
+		}
+
+		/// <summary>Sets the settings that WriteSettings wrote.</summary>
+		private static void ReadSettings(System.IO.BinaryReader reader, object settings)
+		{
+			for (string name = reader.ReadString(); name.Length > 0; name = reader.ReadString())
+			{
+				System.Reflection.PropertyInfo property = settings.GetType().GetProperty(name);
+				if (property.GetSetMethod() == null)
+					ReadSettings(reader, property.GetValue(settings, null));
+				else
+					property.SetValue(settings, property.PropertyType == typeof(DefaultableInteger) ? DefaultableInteger.FromInteger(int.Parse(reader.ReadString(), System.Globalization.CultureInfo.InvariantCulture))
+						: TypeDescriptor.GetConverter(property.PropertyType).ConvertFromInvariantString(reader.ReadString()), null);
 			}
 		}
 
