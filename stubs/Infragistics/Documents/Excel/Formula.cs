@@ -1,5 +1,6 @@
 // Stand-in for the vendor control library (not its code): a worksheet formula; ClosedXML parses and calculates it.
 using System;
+using System.Text.RegularExpressions;
 using ClosedXML.Excel;
 
 namespace Infragistics.Documents.Excel
@@ -13,13 +14,18 @@ namespace Infragistics.Documents.Excel
 		private readonly string text;
 		private readonly CellReferenceMode cellReferenceMode;
 
+		// The references of a formula text (texts, quoted sheet names and bracketed names are skipped): cells, columns and rows,
+		// in A1 (XFD1, $A$70000, A:IV, 1:65536) and in R1C1 (R70000C1, RC[-1], R[2], C300).
+		private static readonly Regex A1References = new Regex(@"""(?:[^""]|"""")*""|'(?:[^']|'')*'|\[[^\]]*\]|(?<![\w.$])(?:\$?(?<column>[A-Z]{1,3})\$?(?<row>\d+)|\$?(?<column>[A-Z]{1,3}):\$?(?<column>[A-Z]{1,3})|\$?(?<row>\d+):\$?(?<row>\d+))(?![\w.(])", RegexOptions.IgnoreCase);
+		private static readonly Regex R1C1References = new Regex(@"""(?:[^""]|"""")*""|'(?:[^']|'')*'|(?<![\w.$])(?:R(?:(?<row>\d+)|\[(?<rowOffset>-?\d+)\])?C(?:(?<column>\d+)|\[(?<columnOffset>-?\d+)\])?|R(?:(?<row>\d+)|\[(?<rowOffset>-?\d+)\])|C(?:(?<column>\d+)|\[(?<columnOffset>-?\d+)\]))(?![\w.(\[])", RegexOptions.IgnoreCase);
+
 		private Formula(string text, CellReferenceMode cellReferenceMode)
 		{
 			this.text = text;
 			this.cellReferenceMode = cellReferenceMode;
 		}
 
-		/// <summary>Parses the text ("=..." in the reference mode); a text without the "=" or one the engine cannot read gives the exception instead.</summary>
+		/// <summary>Parses the text ("=..." in the reference mode); a text without the "=", one the engine cannot read or one referring past the format's last column or row gives the exception instead.</summary>
 		public static bool TryParse(string value, CellReferenceMode cellReferenceMode, WorkbookFormat format, out Formula formula, out FormulaParseException exception)
 		{
 			formula = null;
@@ -54,8 +60,30 @@ namespace Infragistics.Documents.Excel
 			{
 				// The text parsed; only its trial calculation on the blank scratch sheet failed (e.g. a cycle).
 			}
+			// An Excel 97-2003 worksheet has 256 columns (A to IV) and 65,536 rows: a reference past them is no reference of that format.
+			if (format == WorkbookFormat.Excel97To2003)
+				foreach (Match match in (cellReferenceMode == CellReferenceMode.R1C1 ? R1C1References : A1References).Matches(value))
+					if (PastLimit(match.Groups["column"], 0, 256) || PastLimit(match.Groups["columnOffset"], 1, 256) || PastLimit(match.Groups["row"], 0, 65536) || PastLimit(match.Groups["rowOffset"], 1, 65536))
+					{
+						exception = new FormulaParseException("The reference " + match.Value + " is past the last column (IV, 256) or row (65536) of an Excel 97-2003 worksheet.", null);
+						return false;
+					}
 			formula = new Formula(value, cellReferenceMode);
 			return true;
+		}
+
+		/// <summary>Whether a column (letters or number), row or offset of the group is past the limit; an offset of the limit's size or more (added 1) leaves the sheet from any cell.</summary>
+		private static bool PastLimit(Group group, int added, int limit)
+		{
+			foreach (Capture capture in group.Captures)
+			{
+				double number = 0;
+				foreach (char c in capture.Value.TrimStart('-').ToUpperInvariant())
+					number = char.IsDigit(c) ? number * 10 + (c - '0') : number * 26 + (c - 'A' + 1);
+				if (number + added > limit)
+					return true;
+			}
+			return false;
 		}
 
 		public static Formula Parse(string value, CellReferenceMode cellReferenceMode)

@@ -23,6 +23,7 @@ namespace Infragistics.Win.UltraWinEditors
 		private Control editHost;
 		private Rectangle editBounds;
 		private System.Action<object> commitEdit;
+		private System.Action<bool> tabEdit;
 		private System.Func<object> editedValue;
 
 		/// <summary>The control hosted in a cell while it is edited; the editor keeps it off its form otherwise.</summary>
@@ -101,16 +102,16 @@ namespace Infragistics.Win.UltraWinEditors
 			}
 		}
 
-		/// <summary>Hosts the editing control over the cell with the cell's value (clicking it where EnterEditModeAndClick is set), focusing the part of it at the host's point clicked; a press elsewhere on the host or a wheel turn ends the edit.</summary>
+		/// <summary>Hosts the editing control over the cell with the cell's value (clicking it where EnterEditModeAndClick is set), focusing the part of it at the host's point clicked; a press elsewhere on the host, a wheel turn, Escape, Enter or Tab (on to the grid's next cell) ends the edit.</summary>
 		internal void EditCell(Control host, Rectangle bounds, Infragistics.Win.UltraWinGrid.UltraGridCell cell, Point clicked)
 		{
-			this.EditCell(host, bounds, cell.Value, cell.Text, value => { if (!Equals(value, cell.Value)) cell.Value = value; }, clicked);
+			this.EditCell(host, bounds, cell.Value, cell.Text, value => { if (!Equals(value, cell.Value)) cell.Value = value; }, ((Infragistics.Win.UltraWinGrid.UltraGrid)host).TabToCell, clicked);
 		}
 
-		/// <summary>Hosts the editing control over a cell of the host showing the value and text, focusing the part of it at the host's point clicked (if given); the value edited goes to commit when the edit ends.</summary>
-		internal void EditCell(Control host, Rectangle bounds, object cellValue, string cellText, System.Action<object> commit, Point? clicked = null)
+		/// <summary>Hosts the editing control over a cell of the host showing the value and text, focusing the part of it at the host's point clicked (if given); the value edited goes to commit when the edit ends, and tab (Shift: back) moves on after Tab ended it.</summary>
+		internal void EditCell(Control host, Rectangle bounds, object cellValue, string cellText, System.Action<object> commit, System.Action<bool> tab, Point? clicked = null)
 		{
-			this.EndEdit();
+			this.EndEdit(true);
 			if (this.editHost != host)
 			{
 				if (this.editHost != null)
@@ -125,6 +126,8 @@ namespace Infragistics.Win.UltraWinEditors
 			this.editBounds = bounds;
 			string propertyName = this.EditingPropertyName;
 			this.commitEdit = commit;
+			this.tabEdit = tab;
+			this.HookKeys(this.editingControl);
 			this.editedValue = () => string.IsNullOrEmpty(propertyName) ? this.editingControl.Text : TypeDescriptor.GetProperties(this.editingControl)[propertyName].GetValue(this.editingControl);
 			SetValue(this.editingControl, propertyName, cellValue, cellText);
 			// At its designed height (if that is more), placed as DrawCell shows a control: centred on the cell, or from its top.
@@ -164,8 +167,8 @@ namespace Infragistics.Win.UltraWinEditors
 			}
 		}
 
-		/// <summary>Ends the edit: the edited value goes back to the cell (where the control edits a property, not just its text) and the control is hidden.</summary>
-		private void EndEdit()
+		/// <summary>Ends the edit: unless dropped, the edited value goes back to the cell (where the control edits a property, not just its text); the control is hidden.</summary>
+		private void EndEdit(bool keep)
 		{
 			if (this.commitEdit == null)
 				return;
@@ -173,19 +176,48 @@ namespace Infragistics.Win.UltraWinEditors
 			this.commitEdit = null;
 			object value = this.editedValue();
 			this.editingControl.Visible = false;
-			if (!string.IsNullOrEmpty(this.EditingPropertyName))
+			if (keep && !string.IsNullOrEmpty(this.EditingPropertyName))
 				commit(value);
+		}
+
+		/// <summary>The editing control and each control in it hand Escape, Enter and Tab to OnEditingKeyDown (not to the form: Tab doesn't walk through its fields, Enter doesn't click its focused button).</summary>
+		private void HookKeys(Control control)
+		{
+			control.PreviewKeyDown -= OnEditingPreviewKeyDown;
+			control.PreviewKeyDown += OnEditingPreviewKeyDown;
+			control.KeyDown -= this.OnEditingKeyDown;
+			control.KeyDown += this.OnEditingKeyDown;
+			foreach (Control child in control.Controls)
+				this.HookKeys(child);
+		}
+
+		private static void OnEditingPreviewKeyDown(object sender, PreviewKeyDownEventArgs e)
+		{
+			e.IsInputKey |= e.KeyCode == Keys.Escape || e.KeyCode == Keys.Enter || e.KeyCode == Keys.Tab;
+		}
+
+		/// <summary>As in the host's other cells: Escape drops the edit, Enter keeps it, Tab keeps it and moves on; the host takes the focus.</summary>
+		private void OnEditingKeyDown(object sender, KeyEventArgs e)
+		{
+			if (this.commitEdit == null || (e.KeyCode != Keys.Escape && e.KeyCode != Keys.Enter && e.KeyCode != Keys.Tab))
+				return;
+			e.Handled = e.SuppressKeyPress = true;
+			System.Action<bool> tab = this.tabEdit;
+			this.editHost.Focus();
+			this.EndEdit(e.KeyCode != Keys.Escape);
+			if (e.KeyCode == Keys.Tab)
+				tab(e.Shift);
 		}
 
 		private void OnHostMouseDown(object sender, MouseEventArgs e)
 		{
 			if (!this.editBounds.Contains(e.Location))
-				this.EndEdit();
+				this.EndEdit(true);
 		}
 
 		private void OnHostMouseWheel(object sender, MouseEventArgs e)
 		{
-			this.EndEdit();
+			this.EndEdit(true);
 		}
 
 		private static void SetValue(Control control, string propertyName, object value, string text)

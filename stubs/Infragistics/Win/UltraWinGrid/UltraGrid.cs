@@ -2776,7 +2776,7 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		/// <summary>Tab moves to the next (Shift+Tab the previous) cell and edits it where it can be edited; a check box or option set cell only becomes active (Space ticks it, a click picks an option, Tab goes on).</summary>
-		private void TabToCell(bool back)
+		internal void TabToCell(bool back)
 		{
 			// Past the last cell (the first one, going back) Tab leaves the grid for the form's next control.
 			if (!this.PerformAction(back ? UltraGridAction.PrevCellByTab : UltraGridAction.NextCellByTab) && this.FindForm() != null)

@@ -2240,7 +2240,7 @@ namespace Infragistics.Win.UltraWinTree
 			if (container != null && container.EditingControl != null && allow == AllowCellEdit.Full)
 			{
 				this.ActiveCell = cell;
-				container.EditCell(this, rect, cell.Value, GetCellText(cell.Node, cell.Column), edited => this.CommitCellValue(cell, edited));
+				container.EditCell(this, rect, cell.Value, GetCellText(cell.Node, cell.Column), edited => this.CommitCellValue(cell, edited), back => this.TabFromCell(cell, back));
 				return true;
 			}
 			object value = cell.Value;
@@ -2337,32 +2337,38 @@ namespace Infragistics.Win.UltraWinTree
 			{
 				e.Handled = e.SuppressKeyPress = true;
 				this.EndCellEdit(false);
-				if (this.ColumnSettings.TabNavigation != TabNavigation.NextControl)
+				this.TabFromCell(cell, e.Shift);
+			}
+		}
+
+		/// <summary>Tab from the cell (TabNavigation NextControl) moves to the next control, else edits the next editable cell (back: the one before).</summary>
+		private void TabFromCell(UltraTreeNodeCell cell, bool back)
+		{
+			if (this.ColumnSettings.TabNavigation != TabNavigation.NextControl)
+			{
+				// The shown cells in order, node by node.
+				List<UltraTreeNodeCell> cells = new List<UltraTreeNodeCell>();
+				foreach (UltraTreeNode node in this.GetVisibleNodes())
 				{
-					// The shown cells in order, node by node.
-					List<UltraTreeNodeCell> cells = new List<UltraTreeNodeCell>();
-					foreach (UltraTreeNode node in this.GetVisibleNodes())
+					UltraTreeColumnSet columnSet = this.GetCellColumnSet(node);
+					if (columnSet != null)
+						foreach (CellPlace place in this.GetCellPlaces(node, columnSet, 0))
+							cells.Add(node.Cells[place.Column]);
+				}
+				int index = cells.IndexOf(cell);
+				for (int i = index + (back ? -1 : 1); index >= 0 && i >= 0 && i < cells.Count; i += back ? -1 : 1)
+				{
+					AllowCellEdit allow = this.ResolveAllowCellEdit(cells[i]);
+					if (allow == AllowCellEdit.Full || allow == AllowCellEdit.ReadOnly)
 					{
-						UltraTreeColumnSet columnSet = this.GetCellColumnSet(node);
-						if (columnSet != null)
-							foreach (CellPlace place in this.GetCellPlaces(node, columnSet, 0))
-								cells.Add(node.Cells[place.Column]);
-					}
-					int index = cells.IndexOf(cell);
-					for (int i = index + (e.Shift ? -1 : 1); index >= 0 && i >= 0 && i < cells.Count; i += e.Shift ? -1 : 1)
-					{
-						AllowCellEdit allow = this.ResolveAllowCellEdit(cells[i]);
-						if (allow == AllowCellEdit.Full || allow == AllowCellEdit.ReadOnly)
-						{
-							this.ActiveNode = cells[i].Node;
-							this.BeginCellEdit(cells[i]);
-							return;
-						}
+						this.ActiveNode = cells[i].Node;
+						this.BeginCellEdit(cells[i]);
+						return;
 					}
 				}
-				if (this.Parent != null)
-					this.Parent.SelectNextControl(this, !e.Shift, true, true, true);
 			}
+			if (this.Parent != null)
+				this.Parent.SelectNextControl(this, !back, true, true, true);
 		}
 
 		private void OnCellEditorLostFocus(object sender, EventArgs e)
