@@ -24,7 +24,7 @@ namespace Infragistics.Win.UltraWinSchedule
 		}
 
 		/// <summary>Performs an action of the views by name on the calendar's active day; false when the state does not permit it (a move needs an active day).
-		/// A move with shift selects from the other end of the active day's selected range (else the old day) to the new day; with control it adds the new day to the selection.</summary>
+		/// A move with shift selects from the other end of the active day's selected range (else the old day) to the new day; with control it adds the new day to the selection; else the new day alone is selected.</summary>
 		protected bool PerformDayAction(string action, bool shift, bool control)
 		{
 			if (action == "ActivateToday")
@@ -50,6 +50,8 @@ namespace Infragistics.Win.UltraWinSchedule
 			}
 			else if (control)
 				this.CalendarInfo.SelectedDateRanges.Add(to);
+			else
+				this.CalendarInfo.SelectedDateRanges.Clear();
 			this.CalendarInfo.ActivateDay(to);
 			this.Invalidate();
 			return true;
@@ -484,10 +486,12 @@ namespace Infragistics.Win.UltraWinSchedule
 			for (int column = 0; column < 7; column++)
 			{
 				System.Drawing.Rectangle header = new System.Drawing.Rectangle(left + column * cell.Width, 0, cell.Width, HeaderHeight);
+				Appearance[] headerAppearances = { look.DayOfWeekHeaderAppearance, look.DaysOfWeekLook[this.FirstShownDate.AddDays(column).DayOfWeek].HeaderAppearance };
+				System.Drawing.Color headerFore = UltraCalendarLook.ForeColorOf(headerAppearances);
 				g.FillRectangle(System.Drawing.SystemBrushes.Control, header);
-				this.FillWith(g, header, look.DayOfWeekHeaderAppearance);
-				this.FillWith(g, header, look.DaysOfWeekLook[this.FirstShownDate.AddDays(column).DayOfWeek].HeaderAppearance);
-				System.Windows.Forms.TextRenderer.DrawText(g, this.FirstShownDate.AddDays(column).DayOfWeek.ToString(), this.Font, header, this.ForeColor, flags | System.Windows.Forms.TextFormatFlags.VerticalCenter);
+				foreach (Appearance appearance in headerAppearances)
+					this.FillWith(g, header, appearance);
+				System.Windows.Forms.TextRenderer.DrawText(g, this.FirstShownDate.AddDays(column).DayOfWeek.ToString(), this.Font, header, headerFore.IsEmpty ? this.ForeColor : headerFore, flags | System.Windows.Forms.TextFormatFlags.VerticalCenter);
 			}
 			for (int row = 0; row < this.WeeksShown; row++)
 			{
