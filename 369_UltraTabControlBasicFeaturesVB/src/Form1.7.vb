@@ -608,9 +608,7 @@ Partial Public Class Form1
         ' Enable/Disable the TabsPerRow based on the type of TabLayoutStyle.
         '
         Select Case Me.ultraTabControl1.TabLayoutStyle
-            Case TabLayoutStyle.SingleRowTabsPerRow
-
-            Case TabLayoutStyle.MultiRowTabsPerRow
+            Case TabLayoutStyle.SingleRowTabsPerRow, TabLayoutStyle.MultiRowTabsPerRow
                 Me.grpTabsPerRow.Enabled = True
                 Exit Select
 
@@ -622,9 +620,7 @@ Partial Public Class Form1
         ' Enable/Disable TabSizeWidth based on the TabLayoutStyle.
         '
         Select Case Me.ultraTabControl1.TabLayoutStyle
-            Case TabLayoutStyle.SingleRowFixed
-
-            Case TabLayoutStyle.MultiRowFixed
+            Case TabLayoutStyle.SingleRowFixed, TabLayoutStyle.MultiRowFixed
                 Me.lblTabSizeWidth.Enabled = True
                 Me.udTabSizeWidth.Enabled = True
                 Exit Select

@@ -1,8 +1,8 @@
 // Stand-in for the vendor control library (not its code): a Gantt view of a project's tasks, plainly drawn: on the left a grid of the
 // tasks (a tree whose summary tasks expand and collapse; the columns visible by their settings, in their visible positions, movable by
 // dragging a header; a row selector column whose header is drawn as RowSelectorHeaderStyle says; the selected task under the selection
-// overlay; cells edited on a double click where the task settings allow; the task dialog on a double click on a row selector or under the
-// rows), a splitter, and on the right a chart: a header of days in the
+// overlay; cells edited on a double click where the task settings allow, but a summary task's percent complete, which comes from its tasks;
+// the task dialog on a double click on a row selector or under the rows), a splitter, and on the right a chart: a header of days in the
 // additional interval's header text format, each day ColumnWidth wide, and a bar a task (its percent complete inside, a bracket for a
 // summary task, a diamond for a milestone, an arrow at its deadline, its BarTextRight text after it, lines to its predecessors); bars
 // are dragged (moved, resized, percent complete) as AllowedDragActions and the task settings allow. Rows that don't fit scroll, grid and
@@ -367,9 +367,11 @@ namespace Infragistics.Win.UltraWinGanttView
 				}
 				else if (task.IsSummary)
 				{
-					// A summary task: a black bracket over its span.
+					// A summary task: a bracket over its span, its top dark grey with its percent complete black along it.
 					Rectangle top = new Rectangle(bar.X, bar.Y, bar.Width, Math.Max(3, bar.Height / 2));
-					g.FillRectangle(Brushes.Black, top);
+					g.FillRectangle(Brushes.DimGray, top);
+					int h = Math.Min(top.Height, percentHeight);
+					g.FillRectangle(Brushes.Black, top.X, top.Y + (top.Height - h) / 2, (int)(top.Width * Math.Min(100, task.PercentComplete) / 100), h);
 					g.FillPolygon(Brushes.Black, new[] { new Point(bar.Left, top.Bottom), new Point(bar.Left + 5, top.Bottom), new Point(bar.Left, top.Bottom + 5) });
 					g.FillPolygon(Brushes.Black, new[] { new Point(bar.Right, top.Bottom), new Point(bar.Right - 5, top.Bottom), new Point(bar.Right, top.Bottom + 5) });
 				}
@@ -682,6 +684,9 @@ namespace Infragistics.Win.UltraWinGanttView
 				return;
 			Task task = this.ShownRows()[row].Key;
 			string field = Fields[column];
+			// A summary task's percent complete is its tasks', not set.
+			if (field == "PercentComplete" && task.IsSummary)
+				return;
 			string text = field == "Duration" ? task.Duration.TotalDays.ToString("0.##") : field == "PercentComplete" ? task.PercentComplete.ToString() : field == "Deadline" && task.Deadline == DateTime.MinValue ? string.Empty : this.CellText(task, field, this.AllTasks());
 			this.editor = new TextBox { Bounds = new Rectangle(left, this.RowTop(row), Widths[column], this.RowHeight), Text = text, Tag = new KeyValuePair<Task, string>(task, field) };
 			this.editor.KeyDown += (sender, args) =>

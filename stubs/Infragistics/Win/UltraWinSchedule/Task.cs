@@ -79,7 +79,27 @@ namespace Infragistics.Win.UltraWinSchedule
 
 		/// <summary>Whether the task's child tasks are shown (they are until collapsed).</summary>
 		public bool Expanded { get; set; } = true;
-		public float PercentComplete { get; set; }
+		private float percentComplete;
+
+		/// <summary>How far the task is done (0 to 100); a summary task's is its non-summary descendants' average, rounded to two decimals (a value set on it is not used).</summary>
+		public float PercentComplete
+		{
+			get { return this.IsSummary ? (float)System.Math.Round(System.Linq.Enumerable.Average(this.Leaves(), task => (double)task.percentComplete), 2) : this.percentComplete; }
+			set { this.percentComplete = value; }
+		}
+
+		/// <summary>The tasks under this one that have no child tasks, at any depth.</summary>
+		private System.Collections.Generic.IEnumerable<Task> Leaves()
+		{
+			foreach (Task child in this.tasks)
+			{
+				if (child.IsSummary)
+					foreach (Task leaf in child.Leaves())
+						yield return leaf;
+				else
+					yield return child;
+			}
+		}
 		public System.DateTime Deadline { get; set; }
 
 		/// <summary>The task whose child tasks hold this one (null for a root task).</summary>

@@ -26,7 +26,7 @@ namespace Infragistics.Win.UltraWinTabControl
 		public Infragistics.Win.IUIElementDrawFilter DrawFilter { get; set; }
 		private System.Drawing.Size tabSizeValue;
 
-		/// <summary>The tabs' height (where set), and their width under a fixed tab layout style.</summary>
+		/// <summary>The tabs' height (where set), and their width under a fixed tab layout style; for side tabs the width of their column and each tab's height.</summary>
 		public System.Drawing.Size TabSize
 		{
 			get { return this.tabSizeValue; }
@@ -58,10 +58,22 @@ namespace Infragistics.Win.UltraWinTabControl
 		/// <summary>Raised when the selected tab's page changes size with the control.</summary>
 		public event TabPageResizedEventHandler TabPageResized;
 
-		/// <summary>The height of a tab: TabSize's height where set, else a caption's (half as high again under touch metrics) and the padding above and below.</summary>
+		/// <summary>The height of a tab (across the column for side tabs): TabSize's height where set, else a caption's.</summary>
 		private int HeaderHeight
 		{
-			get { return this.TabSize.Height > 0 ? this.TabSize.Height : Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 22) + 2 * Math.Max(0, this.TabPadding.Height); }
+			get { return this.TabSize.Height > 0 ? this.TabSize.Height : this.CaptionHeight; }
+		}
+
+		/// <summary>The height of a caption (half as high again under touch metrics) and the padding above and below.</summary>
+		private int CaptionHeight
+		{
+			get { return Infragistics.Win.Touch.UltraTouchProvider.Scale(this, 22) + 2 * Math.Max(0, this.TabPadding.Height); }
+		}
+
+		/// <summary>Whether a fixed tab layout style makes each tab TabSize's width long along its row.</summary>
+		private bool FixedTabLength
+		{
+			get { return this.TabSize.Width > 0 && (this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.SingleRowFixed || this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowFixed); }
 		}
 		private UltraTab selectedTab;
 
@@ -449,7 +461,8 @@ namespace Infragistics.Win.UltraWinTabControl
 
 		private int GetTabWidth(UltraTab tab)
 		{
-			bool fixedWidth = this.TabSize.Width > 0 && (this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.SingleRowFixed || this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowFixed);
+			// A side tab with a horizontal caption is as wide as its caption: its length along the column is its height.
+			bool fixedWidth = this.FixedTabLength && (!this.TabsAtSide || this.CaptionsTurned);
 			int width = fixedWidth ? this.TabSize.Width : TextRenderer.MeasureText(tab.Text ?? string.Empty, this.Font).Width + 20 + 2 * Math.Max(0, this.TabPadding.Width) + (this.TabsHaveCloseButtons ? CloseGlyphWidth : 0) + (this.Appearance.Image is Image ? 19 : 0);
 			if (this.MinTabWidth > 0)
 				width = Math.Max(width, this.MinTabWidth);
@@ -499,14 +512,15 @@ namespace Infragistics.Win.UltraWinTabControl
 			get { return this.TabOrientation == Infragistics.Win.UltraWinTabs.TabOrientation.RightTop || this.TabOrientation == Infragistics.Win.UltraWinTabs.TabOrientation.RightBottom; }
 		}
 
-		/// <summary>The side tabs: a column as wide as the widest caption, or one tab high for turned captions (at most half the control), scrolled from its first
-		/// shown tab; multi-row layouts wrap them into columns as the top tabs wrap into rows (those past MaxVisibleTabRows scrolled by previous and next
-		/// buttons); below them a row of the buttons (scroll buttons while the tabs don't fit).</summary>
+		/// <summary>The side tabs, TabSize turned with them: a column TabSize's height wide where set, else as wide as the widest caption, or one tab high
+		/// for turned captions (at most half the control); each tab caption-high, or TabSize's width under a fixed layout style, or as long as its turned
+		/// caption. The column scrolls from its first shown tab; multi-row layouts wrap them into columns as the top tabs wrap into rows (those past
+		/// MaxVisibleTabRows scrolled by previous and next buttons); below them a caption-high row of the buttons (scroll buttons while the tabs don't fit).</summary>
 		private System.Collections.Generic.List<HeaderItem> LayOutSideTabs(System.Collections.Generic.List<UltraTab> visible, int[] widths, int spacing, System.Collections.Generic.List<HeaderPart> buttons, int thumbWidth)
 		{
 			System.Collections.Generic.List<HeaderItem> items = new System.Collections.Generic.List<HeaderItem>();
-			int height = HeaderHeight;
-			int[] heights = this.CaptionsTurned ? widths : Enumerable.Repeat(height, visible.Count).ToArray();
+			int height = this.CaptionHeight;
+			int[] heights = this.CaptionsTurned ? widths : Enumerable.Repeat(this.FixedTabLength ? this.TabSize.Width : height, visible.Count).ToArray();
 			if (!this.IsMultiRow && this.ScrollButtons != Infragistics.Win.UltraWinTabs.TabScrollButtons.None
 				&& (this.ScrollButtons == Infragistics.Win.UltraWinTabs.TabScrollButtons.Always || heights.Sum() + visible.Count * spacing > this.ClientSize.Height - (buttons.Count > 0 ? height : 0)))
 				buttons.InsertRange(0, this.GetScrollParts());
@@ -515,7 +529,7 @@ namespace Infragistics.Win.UltraWinTabControl
 			for (;;)
 			{
 				int buttonsWidth = buttons.Sum(part => part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth);
-				column = Math.Min(Math.Max(buttonsWidth, this.CaptionsTurned ? height : widths.Length > 0 ? widths.Max() : 0), this.ClientSize.Width / 2);
+				column = Math.Min(Math.Max(buttonsWidth, this.TabSize.Height > 0 || this.CaptionsTurned ? HeaderHeight : widths.Length > 0 ? widths.Max() : 0), this.ClientSize.Width / 2);
 				area = Math.Max(0, this.ClientSize.Height - (buttons.Count > 0 ? height : 0));
 				this.firstTab = this.IsMultiRow ? 0 : Math.Max(0, Math.Min(this.firstTab, this.GetLastFirstTab(heights, spacing, area)));
 				int x = 0, y = 0;
