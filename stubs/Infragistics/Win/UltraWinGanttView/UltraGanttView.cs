@@ -370,8 +370,7 @@ namespace Infragistics.Win.UltraWinGanttView
 					// A summary task: a bracket over its span, its top dark grey with its percent complete black along it.
 					Rectangle top = new Rectangle(bar.X, bar.Y, bar.Width, Math.Max(3, bar.Height / 2));
 					g.FillRectangle(Brushes.DimGray, top);
-					int h = Math.Min(top.Height, percentHeight);
-					g.FillRectangle(Brushes.Black, top.X, top.Y + (top.Height - h) / 2, (int)(top.Width * Math.Min(100, task.PercentComplete) / 100), h);
+					FillPercentComplete(g, top, task.PercentComplete, percentHeight);
 					g.FillPolygon(Brushes.Black, new[] { new Point(bar.Left, top.Bottom), new Point(bar.Left + 5, top.Bottom), new Point(bar.Left, top.Bottom + 5) });
 					g.FillPolygon(Brushes.Black, new[] { new Point(bar.Right, top.Bottom), new Point(bar.Right - 5, top.Bottom), new Point(bar.Right, top.Bottom + 5) });
 				}
@@ -380,10 +379,7 @@ namespace Infragistics.Win.UltraWinGanttView
 					g.FillRectangle(Brushes.CornflowerBlue, bar);
 					g.DrawRectangle(Pens.Navy, bar.X, bar.Y, bar.Width - 1, bar.Height - 1);
 					if (task.PercentComplete > 0)
-					{
-						int h = Math.Min(bar.Height, percentHeight);
-						g.FillRectangle(Brushes.Black, bar.X, bar.Y + (bar.Height - h) / 2, (int)(bar.Width * Math.Min(100, task.PercentComplete) / 100), h);
-					}
+						FillPercentComplete(g, bar, task.PercentComplete, percentHeight);
 				}
 				if (task.Deadline != DateTime.MinValue)
 				{
@@ -487,6 +483,13 @@ namespace Infragistics.Win.UltraWinGanttView
 		}
 
 		/// <summary>The selected row under the selection overlay: its colour filled translucent, its border as thick as set (a colour left unset or transparent: the highlight colour).</summary>
+		/// <summary>Fills the done part of a bar black from its left, at most the given height, centred in it.</summary>
+		private static void FillPercentComplete(Graphics g, Rectangle bar, float percent, int height)
+		{
+			int h = Math.Min(bar.Height, height);
+			g.FillRectangle(Brushes.Black, bar.X, bar.Y + (bar.Height - h) / 2, (int)(bar.Width * Math.Min(100, percent) / 100), h);
+		}
+
 		private void DrawSelectionOverlay(Graphics g, Rectangle row)
 		{
 			GanttViewGridSettings settings = this.GridSettings;
