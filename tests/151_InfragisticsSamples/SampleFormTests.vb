@@ -10,13 +10,13 @@ Imports Xunit
 
 Public Class SampleFormTests
 
-    Private Shared Function Field(Of T)(form As SampleForm, name As String) As T
+    Friend Shared Function Field(Of T)(form As SampleForm, name As String) As T
         Return DirectCast(GetType(SampleForm).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form), T)
     End Function
 
     ' The form reads ..\Images\IGIcon.ico from the working folder; the test copies the icon to
     ' Images beside it and works from that folder.
-    Private Shared Sub Run(test As Action(Of SampleForm, UltraTilePanel))
+    Friend Shared Sub Run(test As Action(Of SampleForm, UltraTilePanel))
         Dim previous = Environment.CurrentDirectory
         Environment.CurrentDirectory = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Images")
         Dim form As New SampleForm()

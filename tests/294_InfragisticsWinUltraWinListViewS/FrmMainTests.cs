@@ -388,6 +388,9 @@ namespace InfragisticsWinUltraWinListViewS.Tests
             Assert.Same(file, this.List.ActiveItem);
             Assert.True(file.IsSelected);
             Raise(this.List, "OnMouseDown", click);
+            // The edit begins once the double-click time passes with no second click.
+            for (DateTime end = DateTime.Now.AddSeconds(10); !this.List.Controls.OfType<TextBox>().Any() && DateTime.Now < end; System.Threading.Thread.Sleep(10))
+                Application.DoEvents();
             TextBox box = this.List.Controls.OfType<TextBox>().Single();
             box.Text = "c.txt";
             Raise(box, "OnKeyDown", new KeyEventArgs(Keys.Enter));

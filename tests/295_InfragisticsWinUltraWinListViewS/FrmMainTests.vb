@@ -242,6 +242,12 @@ Public Class FrmMainTests
         Raise(form.lvwFiles, "OnMouseDown", click)
         Assert.Same(item, form.lvwFiles.ActiveItem)
         Raise(form.lvwFiles, "OnMouseDown", click)
+        ' The edit begins once the double-click time passes with no second click.
+        Dim endAt = DateTime.Now.AddSeconds(10)
+        While Not form.lvwFiles.Controls.OfType(Of TextBox)().Any() AndAlso DateTime.Now < endAt
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
         Dim box = form.lvwFiles.Controls.OfType(Of TextBox)().Single()
         box.Text = "c.txt"
         Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))

@@ -67,6 +67,12 @@ Public Class Issue182RenameClashTests
         Dim click As New MouseEventArgs(MouseButtons.Left, 1, row.X + 30, row.Y + row.Height \ 2, 0)
         Raise(form.lvwFiles, "OnMouseDown", click)
         Raise(form.lvwFiles, "OnMouseDown", click)
+        ' The edit begins once the double-click time passes with no second click.
+        Dim endAt = DateTime.Now.AddSeconds(10)
+        While Not form.lvwFiles.Controls.OfType(Of TextBox)().Any() AndAlso DateTime.Now < endAt
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
         Dim box = form.lvwFiles.Controls.OfType(Of TextBox)().Single()
         box.Text = "sub1"
         Dim shown = BoxesShownBy(Sub() Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Enter)))

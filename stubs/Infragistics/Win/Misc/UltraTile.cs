@@ -40,6 +40,8 @@ namespace Infragistics.Win.Misc
 			{
 				this.state = value;
 				this.Panel?.PerformLayout();
+				// A tile whose bounds the layout keeps is repainted here, so its header and state button show the new state.
+				this.Invalidate();
 			}
 		}
 

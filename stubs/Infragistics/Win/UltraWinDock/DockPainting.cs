@@ -66,11 +66,14 @@ namespace Infragistics.Win.UltraWinDock
 			graphics.DrawRectangle(SystemPens.ControlDark, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
 			Rectangle text = Rectangle.Inflate(bounds, -3, 0);
 			Image image = TabImage(manager, pane);
-			if (image != null && text.Width > 20)
+			if (image != null && text.Width >= 16)
 			{
 				graphics.DrawImage(image, new Rectangle(text.X, bounds.Y + (bounds.Height - 16) / 2, 16, 16));
 				text = new Rectangle(text.X + 19, text.Y, text.Width - 19, text.Height);
 			}
+			// A compressed tab shows its image (or edges) alone.
+			if (text.Width <= 0)
+				return;
 			// Drawn through the graphics (not GDI text) so a rotated tab turns its text too.
 			using (StringFormat format = new StringFormat(StringFormatFlags.NoWrap) { LineAlignment = StringAlignment.Center, Trimming = StringTrimming.EllipsisCharacter })
 				graphics.DrawString(TabText(pane), font, SystemBrushes.ControlText, text, format);

@@ -486,7 +486,7 @@ namespace Infragistics.Win.UltraWinDock
 				if (shown.Count > 1)
 				{
 					Rectangle strip = new Rectangle(rect.X, rect.Bottom - control.TabStripHeight, rect.Width, control.TabStripHeight);
-					control.TabStrips.Add(new DockTabStrip(strip, group, shown, selected));
+					control.TabStrips.Add(new DockTabStrip(strip, group, shown, selected, control.Font));
 					rect.Height = Math.Max(0, rect.Height - control.TabStripHeight);
 				}
 				this.LayoutPane(control, selected, rect);
@@ -585,6 +585,9 @@ namespace Infragistics.Win.UltraWinDock
 			foreach (DockableControlPane pane in this.ControlPanes)
 				if (pane.DockableWindow != null)
 					pane.DockableWindow.Invalidate();
+			// The docking areas draw the tab groups' tabs (their sizing may have changed).
+			foreach (WindowDockingArea area in this.areaControls.Values)
+				area.Invalidate();
 		}
 
 		public void PinAll()

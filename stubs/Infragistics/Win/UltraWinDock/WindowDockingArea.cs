@@ -39,8 +39,12 @@ namespace Infragistics.Win.UltraWinDock
 			foreach (DockTabStrip strip in this.tabStrips)
 			{
 				e.Graphics.FillRectangle(SystemBrushes.ControlDark, strip.Bounds);
+				// Caption-wide tabs that reach past the strip are cut at its end.
+				System.Drawing.Drawing2D.GraphicsState state = e.Graphics.Save();
+				e.Graphics.SetClip(strip.Bounds, System.Drawing.Drawing2D.CombineMode.Intersect);
 				for (int i = 0; i < strip.Panes.Count; i++)
 					DockPainting.DrawTab(e.Graphics, this.Font, this.Owner, strip.Panes[i], strip.GetTabBounds(i), strip.Panes[i] == strip.Selected);
+				e.Graphics.Restore(state);
 			}
 		}
 
@@ -50,7 +54,7 @@ namespace Infragistics.Win.UltraWinDock
 			base.OnMouseDown(e);
 			foreach (DockTabStrip strip in this.tabStrips.ToArray())
 				for (int i = 0; i < strip.Panes.Count; i++)
-					if (strip.GetTabBounds(i).Contains(e.Location))
+					if (strip.Bounds.Contains(e.Location) && strip.GetTabBounds(i).Contains(e.Location))
 					{
 						this.SelectTab(strip.Group, strip.Panes[i]);
 						return;

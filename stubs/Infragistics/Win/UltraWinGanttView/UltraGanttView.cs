@@ -6,8 +6,8 @@
 // additional interval's header text format, each day ColumnWidth wide, and a bar a task (its percent complete inside, a bracket for a
 // summary task, a diamond for a milestone, an arrow at its deadline, its BarTextRight text after it, lines to its predecessors); bars
 // are dragged (moved, resized, percent complete) as AllowedDragActions and the task settings allow. Rows that don't fit scroll, grid and
-// chart together, by a vertical bar and the wheel. It repaints when its tasks or
-// settings change (checked when the application is idle).
+// chart together, by a vertical bar and the wheel; columns wider than the grid part scroll sideways by a bar under it. It repaints when
+// its tasks or settings change (checked when the application is idle).
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
@@ -48,6 +48,8 @@ namespace Infragistics.Win.UltraWinGanttView
 			this.Controls.Add(this.scroll);
 			this.rowScroll.Scroll += (sender, e) => this.Invalidate();
 			this.Controls.Add(this.rowScroll);
+			this.gridScroll.Scroll += (sender, e) => { this.EndEdit(true); this.Invalidate(); };
+			this.Controls.Add(this.gridScroll);
 			Application.Idle += this.OnIdle;
 		}
 
@@ -67,6 +69,8 @@ namespace Infragistics.Win.UltraWinGanttView
 		private readonly HScrollBar scroll = new HScrollBar();
 		// The rows' scroll bar: its value is the first row shown, grid and chart alike; it shows while the rows and a blank row under them don't fit.
 		private readonly VScrollBar rowScroll = new VScrollBar { Visible = false };
+		// The grid part's scroll bar: its value is the pixels of the columns scrolled out at the left; it shows while the columns don't fit.
+		private readonly HScrollBar gridScroll = new HScrollBar { Visible = false, SmallChange = 20 };
 		private int gridWidth = -1;
 		private Task selected;
 		private string drawnState;
@@ -299,6 +303,7 @@ namespace Infragistics.Win.UltraWinGanttView
 			int height = SystemInformation.HorizontalScrollBarHeight, width = this.rowScroll.Visible ? SystemInformation.VerticalScrollBarWidth : 0;
 			this.scroll.Bounds = new Rectangle(this.ChartLeft, this.ClientSize.Height - height, Math.Max(0, this.ClientSize.Width - this.ChartLeft - width), height);
 			this.rowScroll.Bounds = new Rectangle(this.ClientSize.Width - width, this.HeaderHeight, width, Math.Max(0, this.ClientSize.Height - height - this.HeaderHeight));
+			this.gridScroll.Bounds = new Rectangle(0, this.ClientSize.Height - height, this.GridWidth, height);
 		}
 
 		protected override void OnPaint(PaintEventArgs e)
@@ -326,6 +331,13 @@ namespace Infragistics.Win.UltraWinGanttView
 			this.rowScroll.Maximum = rows.Count;
 			this.rowScroll.LargeChange = fit;
 			this.rowScroll.Value = Math.Max(0, Math.Min(this.rowScroll.Value, rows.Count + 1 - fit));
+			List<int> columns = this.VisibleColumns();
+			int columnsWidth = columns.Sum(c => Widths[c]), room = Math.Max(1, gridWidth - SelectorWidth);
+			this.gridScroll.Visible = columnsWidth > room;
+			this.gridScroll.Maximum = Math.Max(0, columnsWidth - 1);
+			this.gridScroll.LargeChange = room;
+			this.gridScroll.Value = Math.Max(0, Math.Min(this.gridScroll.Value, columnsWidth - room));
+			int offset = this.gridScroll.Value;
 			g.SetClip(new Rectangle(chartLeft, 0, Math.Max(0, this.ClientSize.Width - chartLeft), this.ClientSize.Height));
 			DateTime first = this.FirstShownDay;
 			for (int d = 0; d < days; d++)
@@ -402,21 +414,26 @@ namespace Infragistics.Win.UltraWinGanttView
 			g.ResetClip();
 
 			// The grid: the header (row selector header and captions), the rows (selector, cells), the selection overlay, the splitter.
-			g.SetClip(new Rectangle(0, 0, gridWidth, this.ClientSize.Height));
+			// The columns scroll by the offset, the row selectors stay (an extended first column's caption only while not scrolled).
+			Rectangle gridPart = new Rectangle(0, 0, gridWidth, this.ClientSize.Height), cellsPart = new Rectangle(SelectorWidth, 0, Math.Max(0, gridWidth - SelectorWidth), this.ClientSize.Height);
+			g.SetClip(gridPart);
 			g.FillRectangle(SystemBrushes.Window, 0, 0, gridWidth, this.ClientSize.Height);
-			List<int> columns = this.VisibleColumns();
 			RowSelectorHeaderStyle selectorStyle = this.GridSettings.RowSelectorHeaderStyle;
-			int x0 = SelectorWidth;
+			bool extended = selectorStyle == RowSelectorHeaderStyle.ExtendFirstColumn && offset == 0;
+			if (!extended)
+				g.SetClip(cellsPart);
+			int x0 = SelectorWidth - offset;
 			for (int c = 0; c < columns.Count; c++)
 			{
-				int left = c == 0 && selectorStyle == RowSelectorHeaderStyle.ExtendFirstColumn ? 0 : x0;
+				int left = c == 0 && extended ? 0 : x0;
 				Rectangle caption = new Rectangle(left, 0, x0 + Widths[columns[c]] - left, header);
 				g.FillRectangle(this.dragging == Fields[columns[c]] ? SystemBrushes.ControlDark : SystemBrushes.Control, caption);
 				g.DrawRectangle(SystemPens.ControlDark, caption.X, caption.Y, caption.Width - 1, caption.Height - 1);
 				TextRenderer.DrawText(g, Captions[columns[c]], this.Font, Rectangle.Inflate(caption, -3, 0), this.ForeColor, flags);
 				x0 += Widths[columns[c]];
 			}
-			if (selectorStyle != RowSelectorHeaderStyle.ExtendFirstColumn)
+			g.SetClip(gridPart);
+			if (!extended)
 			{
 				Rectangle corner = new Rectangle(0, 0, SelectorWidth, header);
 				g.FillRectangle(SystemBrushes.Control, corner);
@@ -445,7 +462,8 @@ namespace Infragistics.Win.UltraWinGanttView
 					g.DrawRectangle(Pens.DarkRed, 4, y + rowHeight / 2 - 5, 9, 9);
 					g.FillRectangle(Brushes.DarkRed, 4, y + rowHeight / 2 - 5, 10, 3);
 				}
-				int x = SelectorWidth;
+				g.SetClip(cellsPart);
+				int x = SelectorWidth - offset;
 				foreach (int column in columns)
 				{
 					string field = Fields[column];
@@ -475,6 +493,7 @@ namespace Infragistics.Win.UltraWinGanttView
 				}
 				if (task == this.selected)
 					this.DrawSelectionOverlay(g, new Rectangle(SelectorWidth, y, Math.Max(0, x - SelectorWidth), rowHeight));
+				g.SetClip(gridPart);
 			}
 			g.ResetClip();
 			g.FillRectangle(SystemBrushes.Control, gridWidth, 0, SplitterWidth, this.ClientSize.Height);
@@ -530,10 +549,10 @@ namespace Infragistics.Win.UltraWinGanttView
 		/// <summary>The visible column (index of Fields) at the grid point's x, with its left edge; -1 for none.</summary>
 		private int ColumnAt(int x, out int left)
 		{
-			left = SelectorWidth;
+			left = SelectorWidth - this.gridScroll.Value;
 			foreach (int column in this.VisibleColumns())
 			{
-				if (x >= left && x < left + Widths[column])
+				if (x >= Math.Max(left, SelectorWidth) && x < left + Widths[column])
 					return column;
 				left += Widths[column];
 			}

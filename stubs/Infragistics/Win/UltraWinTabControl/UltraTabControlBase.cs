@@ -384,6 +384,8 @@ namespace Infragistics.Win.UltraWinTabControl
 			public HeaderPart Part;
 			public UltraTab Tab;
 			public Rectangle Bounds;
+			/// <summary>Whether the end of a single row cuts the tab short.</summary>
+			public bool Cut;
 		}
 
 		/// <summary>A setting of the tab row changed: the page is placed again and the row repainted.</summary>
@@ -456,7 +458,7 @@ namespace Infragistics.Win.UltraWinTabControl
 		/// <summary>Whether the shown tab has its close button now (not on a tab cut off at the end of the row).</summary>
 		private bool HasCloseButton(HeaderItem item)
 		{
-			return this.ShowsCloseButton(item.Tab) && (this.IsMultiRow || this.CaptionsTurned || item.Bounds.Width >= this.GetTabWidth(item.Tab));
+			return this.ShowsCloseButton(item.Tab) && (this.IsMultiRow || this.CaptionsTurned || (this.TabsAtSide ? item.Bounds.Width >= this.GetTabWidth(item.Tab) : !item.Cut));
 		}
 
 		private int GetTabWidth(UltraTab tab)
@@ -522,20 +524,21 @@ namespace Infragistics.Win.UltraWinTabControl
 			int height = this.CaptionHeight;
 			int[] heights = this.CaptionsTurned ? widths : Enumerable.Repeat(this.FixedTabLength ? this.TabSize.Width : height, visible.Count).ToArray();
 			if (!this.IsMultiRow && this.ScrollButtons != Infragistics.Win.UltraWinTabs.TabScrollButtons.None
-				&& (this.ScrollButtons == Infragistics.Win.UltraWinTabs.TabScrollButtons.Always || heights.Sum() + visible.Count * spacing > this.ClientSize.Height - (buttons.Count > 0 ? height : 0)))
+				&& (this.ScrollButtons == Infragistics.Win.UltraWinTabs.TabScrollButtons.Always || this.TabsOverflow(visible.Count, heights.Sum() + visible.Count * spacing, this.ClientSize.Height - (buttons.Count > 0 ? height : 0))))
 				buttons.InsertRange(0, this.GetScrollParts());
-			bool perRow = this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowTabsPerRow && this.TabsPerRow > 0;
+			bool perRow = this.IsTabsPerRow;
 			int column, area;
 			for (;;)
 			{
 				int buttonsWidth = buttons.Sum(part => part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth);
 				column = Math.Min(Math.Max(buttonsWidth, this.TabSize.Height > 0 || this.CaptionsTurned ? HeaderHeight : widths.Length > 0 ? widths.Max() : 0), this.ClientSize.Width / 2);
 				area = Math.Max(0, this.ClientSize.Height - (buttons.Count > 0 ? height : 0));
-				this.firstTab = this.IsMultiRow ? 0 : Math.Max(0, Math.Min(this.firstTab, this.GetLastFirstTab(heights, spacing, area)));
+				int[] lengths = this.FitTabLengths(heights, spacing, area, this.CaptionsTurned ? Math.Max(1, this.MinTabWidth) : 1);
+				this.firstTab = this.IsMultiRow ? 0 : Math.Max(0, Math.Min(this.firstTab, this.GetLastFirstTab(lengths, spacing, area)));
 				int x = 0, y = 0;
 				for (int i = this.firstTab; i < visible.Count; i++)
 				{
-					int tabHeight = perRow ? Math.Max(1, area / this.TabsPerRow) : heights[i];
+					int tabHeight = lengths[i];
 					if (this.IsMultiRow && i > 0 && (perRow ? i % this.TabsPerRow == 0 : y + tabHeight > area))
 					{
 						x += column + this.InterRowSpacing.Value;
@@ -672,7 +675,7 @@ namespace Infragistics.Win.UltraWinTabControl
 			int newWidth = (!this.IsMultiRow || newFirst) && newShown ? HeaderHeight + 2 : 0;
 			if (!this.IsMultiRow && this.ScrollButtons != Infragistics.Win.UltraWinTabs.TabScrollButtons.None)
 			{
-				if (this.ScrollButtons == Infragistics.Win.UltraWinTabs.TabScrollButtons.Always || total + newWidth > this.ClientSize.Width - buttons.Count * HeaderButtonWidth)
+				if (this.ScrollButtons == Infragistics.Win.UltraWinTabs.TabScrollButtons.Always || this.TabsOverflow(visible.Count, total + newWidth, this.ClientSize.Width - buttons.Count * HeaderButtonWidth))
 					buttons.InsertRange(0, this.GetScrollParts());
 			}
 			int buttonsWidth, area;
@@ -684,22 +687,23 @@ namespace Infragistics.Win.UltraWinTabControl
 					buttonsWidth += part == HeaderPart.Thumb ? thumbWidth : HeaderButtonWidth;
 				area = Math.Max(0, this.ClientSize.Width - buttonsWidth - (buttonsWidth > 0 ? 2 : 0) - newWidth);
 				int x = 0, y = 0;
-				bool perRow = this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowTabsPerRow && this.TabsPerRow > 0;
+				bool perRow = this.IsTabsPerRow;
+				int[] lengths = this.FitTabLengths(widths, spacing, area, Math.Max(1, this.MinTabWidth));
 				if (this.IsMultiRow)
 					this.firstTab = 0;
 				else
-					this.firstTab = Math.Max(0, Math.Min(this.firstTab, this.GetLastFirstTab(widths, spacing, area)));
+					this.firstTab = Math.Max(0, Math.Min(this.firstTab, this.GetLastFirstTab(lengths, spacing, area)));
 				for (int i = this.firstTab; i < visible.Count; i++)
 				{
-					int width = perRow ? Math.Max(1, area / this.TabsPerRow) : widths[i];
+					int width = lengths[i];
 					if (this.IsMultiRow && i > 0 && (perRow ? i % this.TabsPerRow == 0 : x + width > area))
 					{
 						x = 0;
 						y += HeaderHeight + this.InterRowSpacing.Value;
 					}
-					if (!this.IsMultiRow && (x >= area || this.ShowPartialTabs == DefaultableBoolean.False && x > 0 && x + width > area))
+					if (!this.IsMultiRow && (x >= area || perRow && i - this.firstTab == this.TabsPerRow || this.ShowPartialTabs == DefaultableBoolean.False && x > 0 && x + width > area))
 						break;
-					items.Add(new HeaderItem { Part = HeaderPart.Tab, Tab = visible[i], Bounds = new Rectangle(x, y, this.IsMultiRow ? width : Math.Min(width, area - x), HeaderHeight) });
+					items.Add(new HeaderItem { Part = HeaderPart.Tab, Tab = visible[i], Bounds = new Rectangle(x, y, this.IsMultiRow ? width : Math.Min(width, area - x), HeaderHeight), Cut = !this.IsMultiRow && width > area - x });
 					x += width + spacing;
 				}
 				if (newFirst)
@@ -782,6 +786,51 @@ namespace Infragistics.Win.UltraWinTabControl
 		private void ScrollRows(Infragistics.Win.UltraWinTabs.ScrollType type, int firstRow)
 		{
 			this.ScrollHeader(type, ref this.firstRow, firstRow);
+		}
+
+		/// <summary>Whether the tabs' layout style gives each tab the TabsPerRow share of the row (where TabsPerRow is set).</summary>
+		private bool IsTabsPerRow
+		{
+			get { return (this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowTabsPerRow || this.TabLayoutStyle == Infragistics.Win.UltraWinTabs.TabLayoutStyle.SingleRowTabsPerRow) && this.TabsPerRow > 0; }
+		}
+
+		/// <summary>Whether a single row of count tabs, total long, needs scrolling in the room: under SingleRowTabsPerRow while more than TabsPerRow,
+		/// never where the tabs are justified or sized to fit the row.</summary>
+		private bool TabsOverflow(int count, int total, int room)
+		{
+			if (this.IsTabsPerRow)
+				return count > this.TabsPerRow;
+			return this.TabLayoutStyle != Infragistics.Win.UltraWinTabs.TabLayoutStyle.SingleRowJustified && this.TabLayoutStyle != Infragistics.Win.UltraWinTabs.TabLayoutStyle.SingleRowSizeToFit && total > room;
+		}
+
+		/// <summary>The tabs' lengths along a row (or column) of the area under the layout style: the TabsPerRow share of it; reduced evenly where
+		/// they don't all fit (SingleRowJustified); grown or reduced evenly to fill it (SingleRowSizeToFit), or each row filled so (MultiRowSizeToFit,
+		/// the rows broken as MultiRowAutoSize breaks them); else the lengths given. None is made shorter than min.</summary>
+		private int[] FitTabLengths(int[] lengths, int spacing, int area, int min)
+		{
+			int[] fitted = (int[])lengths.Clone();
+			Infragistics.Win.UltraWinTabs.TabLayoutStyle style = this.TabLayoutStyle;
+			if (this.IsTabsPerRow)
+				for (int i = 0; i < fitted.Length; i++)
+					fitted[i] = Math.Max(1, area / this.TabsPerRow);
+			else if (style == Infragistics.Win.UltraWinTabs.TabLayoutStyle.SingleRowJustified)
+				TabWidths.Justify(fitted, area - Math.Max(0, fitted.Length - 1) * spacing, min);
+			else if (style == Infragistics.Win.UltraWinTabs.TabLayoutStyle.SingleRowSizeToFit)
+				TabWidths.Fill(fitted, 0, fitted.Length, area - Math.Max(0, fitted.Length - 1) * spacing, min);
+			else if (style == Infragistics.Win.UltraWinTabs.TabLayoutStyle.MultiRowSizeToFit)
+			{
+				int start = 0, x = 0;
+				for (int i = 1; i <= fitted.Length; i++)
+				{
+					x += fitted[i - 1] + spacing;
+					if (i < fitted.Length && x + fitted[i] <= area)
+						continue;
+					TabWidths.Fill(fitted, start, i - start, area - (i - start - 1) * spacing, min);
+					start = i;
+					x = 0;
+				}
+			}
+			return fitted;
 		}
 
 		/// <summary>The highest first tab of a single row: the one from which the rest of the tabs fit the area.</summary>
@@ -1101,7 +1150,7 @@ namespace Infragistics.Win.UltraWinTabControl
 			{
 				System.Collections.Generic.List<HeaderItem> layout = this.GetHeaderLayout();
 				HeaderItem shown = layout.Find(item => item.Part == HeaderPart.Tab && item.Tab == tab);
-				if (shown.Tab != null && (this.TabsAtSide || shown.Bounds.Width >= this.GetTabWidth(tab)) || this.firstTab >= index)
+				if (shown.Tab != null && (this.TabsAtSide || !shown.Cut) || this.firstTab >= index)
 					break;
 				this.firstTab++;
 			}

@@ -28,6 +28,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 		private readonly List<KeyValuePair<MdiTab, Rectangle>> tabRects = new List<KeyValuePair<MdiTab, Rectangle>>();
 		private Rectangle previousButton, nextButton, listButton, closeButton;
 		private int firstTab;
+		private int[] widths = new int[0];
 		private MdiTab hotTab, pressedTab;
 		private Point pressedAt;
 		private bool dragging;
@@ -161,9 +162,21 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 				? new Rectangle(bounds.X + 3, y, ButtonSize, ButtonSize) : new Rectangle(bounds.Right - ButtonSize - 3, y, ButtonSize, ButtonSize);
 		}
 
+		/// <summary>How the tabs are sized (TabSizing): Default and Fixed take the tab's TabWidth where set, AutoSize its image and text.</summary>
+		private TabSizing Sizing
+		{
+			get { return this.GroupSetting(s => s.TabSizing); }
+		}
+
+		/// <summary>A compressed tab's width: its edges and its image (and its close button where it shows one).</summary>
+		private int ImageOnlyWidth(MdiTab tab)
+		{
+			return 10 + (this.ShowsIcon(tab) ? 18 : 0) + (this.HasCloseButton(tab) ? ButtonSize + 2 : 0);
+		}
+
 		private int TabWidth(MdiTab tab, Font font)
 		{
-			int width = this.TabSetting(tab, s => s.TabWidth);
+			int width = this.Sizing == TabSizing.AutoSize ? 0 : this.TabSetting(tab, s => s.TabWidth);
 			if (width <= 0)
 			{
 				Size padding = this.GroupSetting(s => s.TabPadding);
@@ -179,7 +192,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			return Math.Max(width, Math.Max(min, 24));
 		}
 
-		/// <summary>Places the tabs from the first shown one and the buttons at the strip's end.</summary>
+		/// <summary>Places the tabs from the first shown one, sized per TabSizing, and the buttons at the strip's end.</summary>
 		private void Arrange()
 		{
 			this.tabRects.Clear();
@@ -188,10 +201,10 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 			int height = this.Height - 3, top = this.AtBottom ? 0 : 3;
 			using (Font bold = new Font(this.Font, FontStyle.Bold))
 			{
-				int[] widths = new int[tabs.Count];
-				int total = 0;
+				int[] widths = this.widths = new int[tabs.Count];
+				TabSizing sizing = this.Sizing;
 				for (int i = 0; i < tabs.Count; i++)
-					total += widths[i] = this.TabWidth(tabs[i], bold);
+					widths[i] = sizing == TabSizing.Compressed && !this.IsSelected(tabs[i]) ? this.ImageOnlyWidth(tabs[i]) : this.TabWidth(tabs[i], bold);
 				int right = this.Width - 2;
 				int buttonY = top + (height - ButtonSize) / 2;
 				if (this.CloseLocation == TabCloseButtonLocation.HeaderArea && this.manager.CanClose(this.Group.SelectedTab))
@@ -200,7 +213,19 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 					this.listButton = new Rectangle(right -= ButtonSize + 1, buttonY, ButtonSize, ButtonSize);
 				DefaultableTabScrollButtons scroll = this.GroupSetting(s => s.ScrollButtons);
 				// The tabs stand 1 px apart from x = 2 to 2 px before the buttons (the scroll buttons too where they always show).
-				bool overflow = total + tabs.Count - 1 > right - 4 - (scroll == DefaultableTabScrollButtons.Always ? 2 * ButtonSize + 1 : 0);
+				int room = right - 4 - (scroll == DefaultableTabScrollButtons.Always ? 2 * ButtonSize + 1 : 0) - (tabs.Count - 1);
+				int min = Math.Max(this.GroupSetting(s => s.MinTabWidth), 10);
+				if (sizing == TabSizing.Justified)
+					TabWidths.Justify(widths, room, min);
+				else if (sizing == TabSizing.SizeToFit)
+					TabWidths.Fill(widths, 0, widths.Length, room, min);
+				int perRow = this.Settings.TabsPerRow > 0 ? this.Settings.TabsPerRow : this.manager.TabGroupSettings.TabsPerRow;
+				if (sizing != TabSizing.TabsPerRow)
+					perRow = 0;
+				int total = 0;
+				foreach (int width in widths)
+					total += width;
+				bool overflow = perRow > 0 ? tabs.Count > perRow : total > room;
 				if (scroll == DefaultableTabScrollButtons.Always || overflow && scroll != DefaultableTabScrollButtons.None)
 				{
 					this.nextButton = new Rectangle(right -= ButtonSize + 1, buttonY, ButtonSize, ButtonSize);
@@ -209,6 +234,14 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 				if (!overflow)
 					this.firstTab = 0;
 				this.firstTab = Math.Max(0, Math.Min(this.firstTab, tabs.Count - 1));
+				if (perRow > 0)
+				{
+					// Each shown tab a TabsPerRow share of the room left beside the buttons.
+					int[] share = new int[perRow];
+					TabWidths.Fill(share, 0, perRow, right - 4 - (perRow - 1), 1);
+					for (int i = this.firstTab; i < tabs.Count; i++)
+						widths[i] = share[(i - this.firstTab) % perRow];
+				}
 				int x = 2;
 				for (int i = this.firstTab; i < tabs.Count && x < right - 2; i++)
 				{
@@ -237,10 +270,9 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 
 		private bool FullyShown(MdiTab tab)
 		{
-			using (Font bold = new Font(this.Font, FontStyle.Bold))
-				foreach (KeyValuePair<MdiTab, Rectangle> pair in this.tabRects)
-					if (pair.Key == tab)
-						return pair.Value.Width >= this.TabWidth(tab, bold);
+			foreach (KeyValuePair<MdiTab, Rectangle> pair in this.tabRects)
+				if (pair.Key == tab)
+					return pair.Value.Width >= this.widths[tab.Index];
 			return false;
 		}
 

@@ -430,7 +430,9 @@ namespace Infragistics.Win.UltraWinToolbars
 			if (this.CreationFilter == null)
 				return;
 			PopupMenuClientAreaUIElement element = new PopupMenuClientAreaUIElement(menu, popup);
-			element.Rect = new Rectangle(Point.Empty, menu.GetPreferredSize(Size.Empty));
+			// The menu laid out has the size it is drawn at (under Mono its preferred size is narrower than that).
+			menu.PerformLayout();
+			element.Rect = new Rectangle(Point.Empty, menu.Size);
 			this.CreationFilter.BeforeCreateChildElements(element);
 			this.CreationFilter.AfterCreateChildElements(element);
 		}
