@@ -14,8 +14,12 @@ Public Class TabStyleTests
         Try
             Dim form As frm52MiscFeatures = OpenSample(Of frm52MiscFeatures)(explorer, "MiscFeatures52", New List(Of String))
             Dim tabs As UltraTabControl = Field(Of UltraTabControl)(form, "tabControl")
-            Dim x As Integer = TextRenderer.MeasureText(tabs.Tabs(0).Text, tabs.Font).Width + 30
-            GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tabs, New Object() {New MouseEventArgs(MouseButtons.Left, 1, x, 10, 0)})
+            ' The row is sized to fit (SingleRowSizeToFit): the first press past the first tab lands on the second.
+            Dim x As Integer = 0
+            While tabs.SelectedTab Is tabs.Tabs(0) AndAlso x < tabs.Width
+                x += 4
+                GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tabs, New Object() {New MouseEventArgs(MouseButtons.Left, 1, x, 10, 0)})
+            End While
             Assert.Equal("hideTheCaption", tabs.SelectedTab.Key)
             Assert.Same(Field(Of Control)(form, "pnlHideTheCaption"), Field(Of Infragistics.Win.Misc.UltraExpandableGroupBox)(form, "grpBoxControlPanel").Panel.Controls(0))
         Finally

@@ -36,7 +36,7 @@ namespace Infragistics.Win.UltraWinDock
 
 		/// <summary>
 		/// The tabs' widths by the group's tab sizing (else the manager's default): caption-wide under AutoSize and Fixed (the dock
-		/// manager gives no width), reduced evenly where they don't fit under Justified (each keeping an image's width), grown or
+		/// manager gives no width), reduced in proportion where they don't fit under Justified (each keeping an image's width), grown or
 		/// reduced to fill the strip under SizeToFit, under Compressed the unselected ones as wide as their image and edges; Default
 		/// and TabsPerRow share the strip equally.
 		/// </summary>

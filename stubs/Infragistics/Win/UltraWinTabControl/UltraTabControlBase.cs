@@ -803,8 +803,8 @@ namespace Infragistics.Win.UltraWinTabControl
 			return this.TabLayoutStyle != Infragistics.Win.UltraWinTabs.TabLayoutStyle.SingleRowJustified && this.TabLayoutStyle != Infragistics.Win.UltraWinTabs.TabLayoutStyle.SingleRowSizeToFit && total > room;
 		}
 
-		/// <summary>The tabs' lengths along a row (or column) of the area under the layout style: the TabsPerRow share of it; reduced evenly where
-		/// they don't all fit (SingleRowJustified); grown or reduced evenly to fill it (SingleRowSizeToFit), or each row filled so (MultiRowSizeToFit,
+		/// <summary>The tabs' lengths along a row (or column) of the area under the layout style: the TabsPerRow share of it; reduced in proportion where
+		/// they don't all fit (SingleRowJustified); grown evenly or reduced in proportion to fill it (SingleRowSizeToFit), or each row filled so (MultiRowSizeToFit,
 		/// the rows broken as MultiRowAutoSize breaks them); else the lengths given. None is made shorter than min.</summary>
 		private int[] FitTabLengths(int[] lengths, int spacing, int area, int min)
 		{

@@ -5,23 +5,25 @@ namespace Infragistics.Win.UltraWinTabs
 {
 	internal static class TabWidths
 	{
-		/// <summary>Grows or reduces the count widths from start by the same amount (none below min) so that together they take up room.</summary>
+		/// <summary>Grows the count widths from start by the same amount, or reduces them in proportion to their widths (none below min), so that
+		/// together they take up room.</summary>
 		public static void Fill(int[] widths, int start, int count, int room, int min)
 		{
-			int largest = 0;
+			int sum = 0;
 			for (int i = start; i < start + count; i++)
-				largest = Math.Max(largest, widths[i]);
+				sum += widths[i];
+			bool grow = room >= sum;
+			// Grown, change is what each gains; reduced, it is the total the widths are scaled to.
+			Func<int, int, int> sized = (width, change) => grow ? width + change : Math.Max(min, (int)((long)width * change / Math.Max(1, sum)));
 			Func<int, int> total = change =>
 			{
-				int sum = 0;
+				int all = 0;
 				for (int i = start; i < start + count; i++)
-					sum += Math.Max(min, widths[i] + change);
-				return sum;
+					all += sized(widths[i], change);
+				return all;
 			};
 			// The largest change whose total still fits, then the pixels left over one each from the first tab on.
-			int low = -largest, high = Math.Max(room, 0);
-			if (total(low) > room)
-				high = low;
+			int low = 0, high = total(0) > room ? 0 : Math.Max(room, sum);
 			while (low < high)
 			{
 				int middle = low + (high - low + 1) / 2;
@@ -32,10 +34,10 @@ namespace Infragistics.Win.UltraWinTabs
 			}
 			int left = room - total(low);
 			for (int i = start; i < start + count; i++)
-				widths[i] = Math.Max(min, widths[i] + low) + (left-- > 0 ? 1 : 0);
+				widths[i] = sized(widths[i], low) + (left-- > 0 ? 1 : 0);
 		}
 
-		/// <summary>Reduces the widths evenly, only where together they are wider than room, so that all are in view.</summary>
+		/// <summary>Reduces the widths in proportion, only where together they are wider than room, so that all are in view.</summary>
 		public static void Justify(int[] widths, int room, int min)
 		{
 			int sum = 0;
