@@ -501,7 +501,6 @@ namespace Infragistics.Win.UltraWinGanttView
 			g.DrawLine(SystemPens.ControlDark, chartLeft - 1, 0, chartLeft - 1, this.ClientSize.Height);
 		}
 
-		/// <summary>The selected row under the selection overlay: its colour filled translucent, its border as thick as set (a colour left unset or transparent: the highlight colour).</summary>
 		/// <summary>Fills the done part of a bar black from its left, at most the given height, centred in it.</summary>
 		private static void FillPercentComplete(Graphics g, Rectangle bar, float percent, int height)
 		{
@@ -509,6 +508,7 @@ namespace Infragistics.Win.UltraWinGanttView
 			g.FillRectangle(Brushes.Black, bar.X, bar.Y + (bar.Height - h) / 2, (int)(bar.Width * Math.Min(100, percent) / 100), h);
 		}
 
+		/// <summary>The selected row under the selection overlay: its colour filled translucent, its border as thick as set (a colour left unset or transparent: the highlight colour).</summary>
 		private void DrawSelectionOverlay(Graphics g, Rectangle row)
 		{
 			GanttViewGridSettings settings = this.GridSettings;

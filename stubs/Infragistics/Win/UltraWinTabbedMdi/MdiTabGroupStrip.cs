@@ -219,9 +219,8 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 					TabWidths.Justify(widths, room, min);
 				else if (sizing == TabSizing.SizeToFit)
 					TabWidths.Fill(widths, 0, widths.Length, room, min);
-				int perRow = this.Settings.TabsPerRow > 0 ? this.Settings.TabsPerRow : this.manager.TabGroupSettings.TabsPerRow;
-				if (sizing != TabSizing.TabsPerRow)
-					perRow = 0;
+				// TabsPerRow 0 or -1 is not set: the manager's applies.
+				int perRow = sizing == TabSizing.TabsPerRow ? this.GroupSetting(s => Math.Max(0, s.TabsPerRow)) : 0;
 				int total = 0;
 				foreach (int width in widths)
 					total += width;
