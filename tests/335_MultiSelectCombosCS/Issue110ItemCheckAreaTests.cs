@@ -40,7 +40,7 @@ namespace MultiSelectCombosCS.Tests
             }
         }
 
-        private static ContextMenuStrip Open(UltraComboEditor combo)
+        internal static ContextMenuStrip Open(UltraComboEditor combo)
         {
             BindingFlags flags = BindingFlags.Instance | BindingFlags.NonPublic;
             for (int i = 0; i < 50 && typeof(UltraComboEditor).GetField("checkList", flags).GetValue(combo) != null; i++)
@@ -50,7 +50,7 @@ namespace MultiSelectCombosCS.Tests
         }
 
         /// <summary>A mouse click at the point of the open list, the pointer there as the user's would be.</summary>
-        private static void Click(ContextMenuStrip list, Point at)
+        internal static void Click(ContextMenuStrip list, Point at)
         {
             BindingFlags flags = BindingFlags.Instance | BindingFlags.NonPublic;
             Cursor.Position = list.PointToScreen(at);

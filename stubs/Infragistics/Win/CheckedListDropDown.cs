@@ -11,8 +11,9 @@ namespace Infragistics.Win
 		/// <summary>Adds to the menu a check box item for each text, in the state checkState gives; a click on one calls toggle with its index
 		/// and shows the states after it (a handler of the change may have checked or unchecked others), and the menu opens again at the point
 		/// on the owner for the next check (closing it otherwise, or Enter, closes it). A check box aligned elsewhere than left is drawn where the alignment puts it in the item.
-		/// Unless checkArea is Item, only a click on the box checks: a click on the rest of the item closes the list and checks nothing.</summary>
-		internal static void AddCheckItems(ContextMenuStrip menu, Control owner, Point at, IList<string> texts, Func<int, CheckState> checkState, Action<int> toggle, ContentAlignment checkBoxAlignment = ContentAlignment.MiddleLeft, ItemCheckArea checkArea = ItemCheckArea.Item)
+		/// Unless checkArea is Item, only a click on the box checks: a click on the rest of the item closes the list and checks nothing
+		/// (it picks the item with pick, where one is given).</summary>
+		internal static void AddCheckItems(ContextMenuStrip menu, Control owner, Point at, IList<string> texts, Func<int, CheckState> checkState, Action<int> toggle, ContentAlignment checkBoxAlignment = ContentAlignment.MiddleLeft, ItemCheckArea checkArea = ItemCheckArea.Item, Action<int> pick = null)
 		{
 			// Whether the mouse went down on an item outside its box while only the box checks.
 			bool outsideBox = false;
@@ -36,6 +37,8 @@ namespace Infragistics.Win
 					// The list closes at once, not as a click on an item (which its owner takes for "stays open").
 					if (outsideBox)
 						menu.Close(ToolStripDropDownCloseReason.CloseCalled);
+					if (outsideBox && pick != null)
+						pick(index);
 				};
 				item.Click += (sender, args) =>
 				{

@@ -226,7 +226,8 @@ namespace Infragistics.Win.UltraWinEditors
 		private bool checkListClosedByClick;
 
 		/// <summary>With check boxes the list drops down under the editor with a check box by each item; a click checks the item
-		/// (TriStateCheck: then makes it indeterminate) or unchecks it, and the list stays open for the next one.</summary>
+		/// (TriStateCheck: then makes it indeterminate) or unchecks it, and the list stays open for the next one
+		/// (unless the checks make the value, a click on an item's text where only the box checks selects the item).</summary>
 		private void ShowCheckList()
 		{
 			if (this.checkList != null || this.items.Count == 0)
@@ -238,7 +239,8 @@ namespace Infragistics.Win.UltraWinEditors
 				ValueListItem item = this.items[i];
 				item.CheckState = item.CheckState == CheckState.Unchecked ? CheckState.Checked
 					: item.CheckState == CheckState.Checked && this.CheckedListSettings.CheckBoxStyle == CheckStyle.TriStateCheck ? CheckState.Indeterminate : CheckState.Unchecked;
-			}, this.CheckedListSettings.CheckBoxAlignment, this.CheckedListSettings.ItemCheckArea);
+			}, this.CheckedListSettings.CheckBoxAlignment, this.CheckedListSettings.ItemCheckArea,
+				this.CheckedListSettings.EditorValueSource == EditorWithComboValueSource.CheckedItems ? null : (Action<int>)this.Select);
 			menu.Closed += (sender, args) =>
 			{
 				if (args.CloseReason == ToolStripDropDownCloseReason.ItemClicked)

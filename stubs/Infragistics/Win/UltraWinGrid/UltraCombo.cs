@@ -666,7 +666,8 @@ namespace Infragistics.Win.UltraWinGrid
 			this.Invalidate();
 		}
 
-		/// <summary>With a CheckStateMember the list shows a check box for each row: a click checks or unchecks the row and the list stays open for the next one.</summary>
+		/// <summary>With a CheckStateMember the list shows a check box for each row: a click checks or unchecks the row and the list stays open for the next one
+		/// (unless the checks make the value, a click on a row's text where only the box checks selects the row).</summary>
 		private void AddCheckItems(System.Windows.Forms.ContextMenuStrip menu)
 		{
 			System.Collections.Generic.List<string> texts = new System.Collections.Generic.List<string>();
@@ -674,7 +675,8 @@ namespace Infragistics.Win.UltraWinGrid
 				texts.Add(this.RowText(row));
 			Infragistics.Win.CheckedListDropDown.AddCheckItems(menu, this, new System.Drawing.Point(0, this.Height), texts, this.GetCheckState,
 				i => this.SetCheckState(i, this.GetCheckState(i) == System.Windows.Forms.CheckState.Checked ? System.Windows.Forms.CheckState.Unchecked : System.Windows.Forms.CheckState.Checked),
-				System.Drawing.ContentAlignment.MiddleLeft, this.CheckedListSettings.ItemCheckArea);
+				System.Drawing.ContentAlignment.MiddleLeft, this.CheckedListSettings.ItemCheckArea,
+				this.ChecksMakeValue ? null : (Action<int>)(i => this.SelectRow(this.Rows[i])));
 		}
 
 		/// <summary>The row's display text: its DisplayMember (the ValueMember when none is set, else the first visible column) cell.</summary>
