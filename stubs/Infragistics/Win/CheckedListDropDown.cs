@@ -36,9 +36,10 @@ namespace Infragistics.Win
 					outsideBox = checkArea != ItemCheckArea.Item && !BoxBounds(item, checkBoxAlignment).Contains(inItem);
 					// The list closes at once, not as a click on an item (which its owner takes for "stays open").
 					if (outsideBox)
+					{
 						menu.Close(ToolStripDropDownCloseReason.CloseCalled);
-					if (outsideBox && pick != null)
-						pick(index);
+						pick?.Invoke(index);
+					}
 				};
 				item.Click += (sender, args) =>
 				{
