@@ -305,10 +305,18 @@ namespace Infragistics.Win.UltraWinGrid
 							target = row.Cells[rowColumns[step > 0 ? 0 : rowColumns.Count - 1]];
 					}
 				}
-				else if (action == UltraGridAction.AboveCell)
-					target = previous == null ? null : previous.Cells[cell.Column];
-				else if (action == UltraGridAction.BelowCell)
-					target = next == null ? null : next.Cells[cell.Column];
+				else if (action == UltraGridAction.AboveCell || action == UltraGridAction.BelowCell)
+				{
+					// The cell above (below) is in the band's row the grid shows next above (below) it, under this parent or another; rows of other bands are passed over.
+					int step = action == UltraGridAction.BelowCell ? 1 : -1;
+					List<UltraGridRow> shown = this.ShownDataRows();
+					int at = shown.IndexOf(cell.Row);
+					UltraGridRow row = at < 0 ? (step > 0 ? next : previous) : null;
+					for (int i = at + step; at >= 0 && row == null && i >= 0 && i < shown.Count; i += step)
+						if (shown[i].Band == cell.Row.Band)
+							row = shown[i];
+					target = row == null ? null : row.Cells[cell.Column];
+				}
 			}
 			if (target == null)
 				return false;
