@@ -311,10 +311,8 @@ namespace Infragistics.Win.UltraWinGrid
 					int step = action == UltraGridAction.BelowCell ? 1 : -1;
 					List<UltraGridRow> shown = this.ShownDataRows();
 					int at = shown.IndexOf(cell.Row);
-					UltraGridRow row = at < 0 ? (step > 0 ? next : previous) : null;
-					for (int i = at + step; at >= 0 && row == null && i >= 0 && i < shown.Count; i += step)
-						if (shown[i].Band == cell.Row.Band)
-							row = shown[i];
+					UltraGridRow row = at < 0 ? (step > 0 ? next : previous)
+						: (step > 0 ? shown.Skip(at + 1) : shown.Take(at).Reverse()).FirstOrDefault(r => r.Band == cell.Row.Band);
 					target = row == null ? null : row.Cells[cell.Column];
 				}
 			}
