@@ -246,9 +246,15 @@ Public Class MainTests
     Public Sub List()
         AssertWrites("List_Click", Res.List_List, Res.Shared_SublistItem)
     End Sub
+    ''' <summary>The text is in the face read from the sample's font file (DejaVu Sans Mono Oblique), embedded in the document.</summary>
     <Fact>
     Public Sub LocalFonts()
-        AssertTitle("LocalFonts_Click", Res.LocalFonts_Title)
+        Using document As PdfDocument = PdfReader.Open(Press("LocalFonts_Click"), PdfDocumentOpenMode.Import)
+            Assert.Equal(Res.LocalFonts_Title, document.Info.Title)
+            Dim fonts As PdfDictionary = document.Pages(0).Resources.Elements.GetDictionary("/Font")
+            Dim local As PdfDictionary = fonts.Elements.Keys.Select(Function(key) fonts.Elements.GetDictionary(key)).Single(Function(font) font.Elements.GetName("/BaseFont").Contains("DejaVu Sans Mono Oblique"))
+            Assert.NotNull(local.Elements.GetDictionary("/FontDescriptor").Elements.GetDictionary("/FontFile2"))
+        End Using
     End Sub
     <Fact>
     Public Sub MetafileImage()

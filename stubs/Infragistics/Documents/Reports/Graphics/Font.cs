@@ -24,7 +24,7 @@ namespace Infragistics.Documents.Reports.Graphics
 		/// <summary>The name asked for (the system may stand another family in).</summary>
 		private readonly string requestedName;
 
-		/// <summary>A font read from a local font file (measured and drawn on screen with the file's family; the document names the font).</summary>
+		/// <summary>A font read from a local font file (measured and drawn on screen with the file's family; the document embeds the file's face).</summary>
 		public Font(string name, float size, FontStyle style, string fileName)
 			: this(FromFile(fileName, size, style))
 		{

@@ -53,7 +53,7 @@ namespace Infragistics.Documents.Reports.Report
 		public static void Write(Report report, Stream stream)
 		{
 			if (GlobalFontSettings.FontResolver == null)
-				GlobalFontSettings.FontResolver = new PdfSharp.Snippets.Font.FailsafeFontResolver();
+				GlobalFontSettings.FontResolver = new LocalFontResolver();
 			PdfDocument document = new PdfDocument();
 			XGraphics measure = XGraphics.CreateMeasureContext(new XSize(10000, 10000), XGraphicsUnit.Point, XPageDirection.Downwards);
 			List<KeyValuePair<PdfPage, Section.SectionElement>> numberedPages = new List<KeyValuePair<PdfPage, Section.SectionElement>>();
@@ -1382,7 +1382,8 @@ namespace Infragistics.Documents.Reports.Report
 			foreach (char c in content)
 				if (c > 255)
 					ansi = false;
-			return new XFont(font != null ? font.Name : "Arial", font != null ? font.SizeInPoints : DefaultFontSize, fontStyle,
+			string family = font == null ? "Arial" : style.Font.FileName == null ? font.Name : LocalFontResolver.Add(style.Font.FileName);
+			return new XFont(family, font != null ? font.SizeInPoints : DefaultFontSize, fontStyle,
 				new XPdfFontOptions(ansi ? PdfFontEncoding.WinAnsi : PdfFontEncoding.Unicode));
 		}
 
