@@ -198,6 +198,12 @@ namespace Infragistics.Samples
             if (disposing && (components != null))
             {
                 components.Dispose();
+                AnimatedImageManager.ImageFrameChanged -= new EventHandler<AnimatedImageManager.ImageFrameChangedEventArgs>(AnimatedImageManager_ImageFrameChanged);
+                if (this.loadingAnimatedImage != null)
+                {
+                    this.loadingAnimatedImage.Dispose();
+                    this.loadingAnimatedImage = null;
+                }
                 if (this.igLogoAnimatedImage != null)
                 {
                     this.igLogoAnimatedImage.Dispose();
