@@ -448,7 +448,7 @@ namespace Infragistics.Samples
         private void CreateLinearGauge()
         {
             this.ultraLinearGauge1.Margin = new Padding(30, 30, 0, 0);
-            this.ultraLinearGauge1.TransitionDuration = this.uTBTransitionDuration.Value;
+            this.ultraLinearGauge1.TransitionDuration = this.uTBTransitionDuration.Value * 1000;
             // Start-up values match preset 1: value 180, step 40, maximum 200.
             this.ultraLinearGauge1.Value = 180;
             this.ultraLinearGauge1.Interval = 40;
@@ -499,8 +499,8 @@ namespace Infragistics.Samples
             this.ultraLinearGauge1.MaximumValue = 200;
             this.ultraLinearGauge1.NeedleBrush = linearNeedleFill;
             this.ultraLinearGauge1.FontBrush = labelForeground;
-            this.ultraLinearGauge1.TickBrush = minorTickMarkFill;
-            this.ultraLinearGauge1.MinorTickBrush = majorTickMarkFill;
+            this.ultraLinearGauge1.TickBrush = majorTickMarkFill;
+            this.ultraLinearGauge1.MinorTickBrush = minorTickMarkFill;
             this.ultraLinearGauge1.BackingBrush = linearDialBackground;
             this.ultraLinearGauge1.RangeInnerExtent = 0.05;
             this.ultraLinearGauge1.RangeOuterExtent = 0.65;
