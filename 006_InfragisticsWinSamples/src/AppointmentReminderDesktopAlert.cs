@@ -283,8 +283,8 @@ namespace Infragistics.Win.Samples
             UltraDesktopAlertShowWindowInfo window = new UltraDesktopAlertShowWindowInfo();
             // Caption and text are link markup, so clicking either opens the appointment through
             // OnLinkClicked.
-            window.Caption = FormatLink( this.scheduleOwner.Name, true );
-            window.Text = FormatLink( appointment.Subject, appointment.Description, line1ForeColor, line2ForeColor );
+            window.Caption = FormatLink( EscapeMarkup( this.scheduleOwner.Name ), true );
+            window.Text = FormatLink( EscapeMarkup( appointment.Subject ), EscapeMarkup( appointment.Description ), line1ForeColor, line2ForeColor );
             window.Key = this.scheduleOwner.Key;
             // Data carries the appointment back to the link, button and tool handlers, which read
             // it with 'as Appointment'.
@@ -406,6 +406,11 @@ namespace Infragistics.Win.Samples
 
             // recall the UltraDesktopAlertWindowInfo class that we cached off in the DropDownButtonClicked event handler
             UltraDesktopAlertWindowInfo windowInfo = this.popupMenuTool.Tag as UltraDesktopAlertWindowInfo;
+            // only handle windows whose appointment belongs to this instance's owner
+            Appointment ownedAppointment = windowInfo != null ? windowInfo.Data as Appointment : null;
+            if ( ownedAppointment == null || ownedAppointment.Owner != this.scheduleOwner )
+                return;
+            this.popupMenuTool.Tag = null;
             // Holds whether the chosen action ends the reminder; find, mail and tasks set it to
             // false.
             bool popupWindowClosed = true;
@@ -484,6 +489,14 @@ namespace Infragistics.Win.Samples
         {
             string type = ( bold ) ? "bold" : "normal";
             return string.Format( linkFormatString, text, type );
+        }
+
+        private static string EscapeMarkup( string text )
+        {
+            if ( text == null )
+                return null;
+
+            return text.Replace( "&", "&amp;" ).Replace( "<", "&lt;" ).Replace( ">", "&gt;" ).Replace( "\"", "&quot;" );
         }
 
         public static string FormatLink( string line1Text, string line2Text, Color line1ForeColor, Color line2ForeColor )
