@@ -139,7 +139,7 @@ namespace Infragistics.Win.Samples
         {
             // Slots are cleared, so a later GetBitmap reloads the icon instead of returning a
             // disposed bitmap.
-            for ( int i = 0; i < this.IconCount; i++ )
+            for ( int i = 0; this.bitmaps != null && i < this.IconCount; i++ )
             {
                 if ( this.bitmaps[ i ] != null )
                 {
