@@ -119,9 +119,9 @@ namespace MiscBasicFeatures
                 if ( typeof( object ) == propertyType )
                     continue;
 
-                // Keeps properties typed exactly as AppearanceBase or as one of its base classes.
+                // Keeps properties typed exactly as AppearanceBase or as one of its derived classes.
                 // IsSubclassOf ignores interfaces, so interface-typed properties are never kept.
-                if (propertyType == appearanceBaseType || appearanceBaseType.IsSubclassOf(propertyType))
+                if (propertyType == appearanceBaseType || propertyType.IsSubclassOf(appearanceBaseType))
                 {
                     propertyDescriptors.Add(pd);
                 }
