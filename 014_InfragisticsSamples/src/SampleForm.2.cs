@@ -242,7 +242,7 @@ namespace Infragistics.Samples
 			
 			// Putting these labels on the right keeps them apart from the price axis labels.
 			this.yAxis2.LabelLocation = Infragistics.Win.DataVisualization.AxisLabelsLocation.OutsideRight;
-			this.yAxis2.FormatLabel += (Infragistics.Win.DataVisualization.AxisLabelInfo info) => string.Format("{0:C0} K", info.Value * 100000000000000L);
+			this.yAxis2.FormatLabel += (Infragistics.Win.DataVisualization.AxisLabelInfo info) => string.Format("{0:C0} K", info.Value / 1000);
 			
 			Infragistics.Win.DataVisualization.FinancialPriceSeries priceSeries = new Infragistics.Win.DataVisualization.FinancialPriceSeries();
 			priceSeries.Thickness = 3.0;
@@ -286,12 +286,14 @@ namespace Infragistics.Samples
             // assigned here or the Load handler would throw a NullReferenceException.
             this.yAxis2 = new Infragistics.Win.DataVisualization.NumericYAxis();		
 			//Load theme
-			System.IO.Stream themeStream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl");
+			using (System.IO.Stream themeStream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl"))
+			{
 
 			// The theme is applied only when the resource is found. Otherwise the form keeps its
 			// default styling.
 			if (themeStream != null)
 				Infragistics.Win.AppStyling.StyleManager.Load(themeStream);
+			}
 			InitializeComponent();
 			// This must follow InitializeComponent, because InitializeForm dereferences
 			// UltraFormManager1, SplitterTop and sampleInfo, which stay null until then.
