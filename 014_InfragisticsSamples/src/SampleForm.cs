@@ -27,7 +27,7 @@ namespace Infragistics.Samples
             Win.DataVisualization.NumericYAxis yAxis1 = new Win.DataVisualization.NumericYAxis();
             // These labels sit on the right, apart from the price axis labels on the left.
             yAxis1.LabelLocation = Win.DataVisualization.AxisLabelsLocation.OutsideRight;
-            yAxis1.FormatLabel += (info) => string.Format("{0:C0} K", ((double)info.Value) * 100000000000000);
+            yAxis1.FormatLabel += (info) => string.Format("{0:C0} K", ((double)info.Value) / 1000);
 
             Win.DataVisualization.FinancialPriceSeries series0 = new Win.DataVisualization.FinancialPriceSeries();
             series0.Thickness = 3;
