@@ -138,6 +138,7 @@ namespace BulletLists
             catch (Exception ex)
             {
                 UltraMessageBoxManager.Show(this, ex.Message, Properties.Resources.ErrorMessageTitle);
+                return null;
             }
             finally
             {
@@ -146,7 +147,7 @@ namespace BulletLists
                 if (writer != null)
                     writer.Dispose();
             }
-            // The name is returned even when writing failed. LaunchDocument opens only a file that
+            // Null is returned when writing failed, so no stale file is opened. LaunchDocument opens only a file that
             // exists at this relative path in the current working directory.
             return filename;
         }
@@ -189,8 +190,9 @@ namespace BulletLists
             catch (Exception ex)
             {
                 UltraMessageBoxManager.Show(this, ex.Message, Properties.Resources.ErrorMessageTitle);
+                return null;
             }
-            // This returns the same name as the streamer path does when saving fails, so any
+            // This returns null, as the streamer path does, when saving fails, so any
             // failure has already been shown in the message box.
             return filename;
         }
@@ -210,9 +212,9 @@ namespace BulletLists
                 // BulletText must change together. Numbered styles keep the default font and text.
                 blp.BulletText = blp.Level == 0 ? "l" : "o";
             }
-            // Level 0 gives (0 - 1) * 0.25 = -0.25 and level 1 gives 0. The values are in inches
+            // Level 0 gives (0 + 1) * 0.25 = 0.25 and level 1 gives 0.5. The values are in inches
             // because Unit is set to Inch before ConfigureLevel runs.
-            blp.Indent = (blp.Level - 1) * 0.25f;
+            blp.Indent = (blp.Level + 1) * 0.25f;
         }
 
         private void cmdGenerate_Click(object sender, EventArgs e)
