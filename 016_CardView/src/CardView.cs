@@ -139,7 +139,7 @@ namespace CardView
             this.chkBand1.Checked = !this.chkBand0.Checked;
 
             int bandIndex = this.chkBand0.Checked ? 0 : 1;
-            this.ViewSelectedBand(bandIndex, this.chkBand0.Checked);
+            this.ViewSelectedBand(bandIndex, true);
         }
 
         private void chkBand1_CheckedChanged(object sender, EventArgs e)
@@ -150,7 +150,7 @@ namespace CardView
             // Band 1 when this box is checked, otherwise band 0, mirroring the rule in the
             // chkBand0 handler.
             int bandIndex = this.chkBand1.Checked ? 1 : 0;
-            this.ViewSelectedBand(bandIndex, this.chkBand1.Checked);
+            this.ViewSelectedBand(bandIndex, true);
         }
 
         #endregion //eventHandlers
@@ -284,10 +284,10 @@ namespace CardView
             //Reset 
             band.CardSettings.Reset();
             // Every preset starts from reset card settings, override and header visibility, so
-            // nothing from the previous preset carries over, and scrollbars always end up off
-            // after a preset change. The grid-wide UseOsThemes is turned back on below because
+            // nothing from the previous preset carries over, and scrollbars follow the scrolling
+            // check box after a preset change. The grid-wide UseOsThemes is turned back on below because
             // Techno and Borders Style 2 and 3 switch it off, and it is not part of the band.
-            band.CardSettings.CardScrollbars = CardScrollbars.None;
+            band.CardSettings.CardScrollbars = this.chkCardScrolling.Checked ? CardScrollbars.Automatic : CardScrollbars.None;
             band.Override.Reset();
             band.ResetHeaderVisible();
 
