@@ -114,22 +114,22 @@ namespace ChartSamplesExplorerCS.ChartInteraction
 
                 if (gte.Start < DraggingGanttElementTool.minDataTime)
                 {
-                    // Reassigned delta carries the clamp correction into later entries, so entries
-                    // after a clamped one move by the corrected amount, not the pointer's.
-                    delta = DraggingGanttElementTool.minDataTime - gte.Start;
+                    // The clamp correction is kept apart from delta, so entries after a clamped one
+                    // still move by the pointer's amount.
+                    TimeSpan correction = DraggingGanttElementTool.minDataTime - gte.Start;
 
-                    gte.Start += delta;
-                    gte.End += delta;
+                    gte.Start += correction;
+                    gte.End += correction;
                 }
 
                 // Checked after the start clamp, so when an entry is longer than the window its
                 // end wins and its start may fall before the minimum.
                 if (gte.End > DraggingGanttElementTool.maxDataTime)
                 {
-                    delta = gte.End - DraggingGanttElementTool.maxDataTime;
+                    TimeSpan overshoot = gte.End - DraggingGanttElementTool.maxDataTime;
 
-                    gte.Start -= delta;
-                    gte.End -= delta;
+                    gte.Start -= overshoot;
+                    gte.End -= overshoot;
                 }
             }
 
