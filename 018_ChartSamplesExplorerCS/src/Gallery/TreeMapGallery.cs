@@ -47,6 +47,17 @@ namespace ChartSamplesExplorerCS.Gallery
             {
                 components.Dispose();
             }
+            // The pictures were loaded from files in Load, so they are this form's to dispose.
+            if (disposing)
+            {
+                foreach (Infragistics.Win.UltraWinEditors.UltraPictureBox box in new Infragistics.Win.UltraWinEditors.UltraPictureBox[] { this.ultraPictureBox3, this.ultraPictureBox4, this.ultraPictureBox5 })
+                {
+                    System.Drawing.Image image = box.Image as System.Drawing.Image;
+                    box.Image = null;
+                    if (image != null)
+                        image.Dispose();
+                }
+            }
             base.Dispose(disposing);
         }
 
@@ -220,7 +231,7 @@ namespace ChartSamplesExplorerCS.Gallery
                         _lbl.ForeColor = Color.Blue;
                         // A new Font replaces the old one on every hover, and its style is only
                         // Underline, so any bold or italic is dropped.
-                        _lbl.Font = new Font(_lbl.Font.FontFamily,_lbl.Font.Size,FontStyle.Underline);
+                        SetLabelFont(_lbl, FontStyle.Underline);
                     }
                 }
             }
@@ -238,7 +249,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label _lbl = (Label)_c;
                         _lbl.ForeColor = Color.Blue;
-                        _lbl.Font = new Font(_lbl.Font.FontFamily, _lbl.Font.Size, FontStyle.Underline);
+                        SetLabelFont(_lbl, FontStyle.Underline);
                     }
                 }
             }
@@ -261,9 +272,9 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label _lbl = (Label)_c;
                         _lbl.ForeColor = Color.Black;
-                        // Omitting the style gives a regular font, which clears the hover
+                        // A regular style clears the hover
                         // underline.
-                        _lbl.Font = new Font(_lbl.Font.FontFamily, _lbl.Font.Size);
+                        SetLabelFont(_lbl, FontStyle.Regular);
                     }
                 }
             }
@@ -281,9 +292,19 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label _lbl = (Label)_c;
                         _lbl.ForeColor = Color.Black;
-                        _lbl.Font = new Font(_lbl.Font.FontFamily, _lbl.Font.Size);
+                        SetLabelFont(_lbl, FontStyle.Regular);
                     }
                 }
+            }
+        }
+
+        private static void SetLabelFont(Label lbl, FontStyle style)
+        {
+            Font _old = lbl.Font;
+            lbl.Font = new Font(_old.FontFamily, _old.Size, style);
+            if (lbl.Parent == null || !ReferenceEquals(_old, lbl.Parent.Font))
+            {
+                _old.Dispose();
             }
         }
 
