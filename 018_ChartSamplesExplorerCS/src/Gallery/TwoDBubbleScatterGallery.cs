@@ -50,6 +50,14 @@ namespace ChartSamplesExplorerCS.Gallery
 				{
 					components.Dispose();
 				}
+				if (this.ultraPictureBox1.Image is Image)
+				{
+					((Image)this.ultraPictureBox1.Image).Dispose();
+				}
+				if (this.ultraPictureBox2.Image is Image)
+				{
+					((Image)this.ultraPictureBox2.Image).Dispose();
+				}
 			}
 			base.Dispose( disposing );
 		}
@@ -179,7 +187,7 @@ namespace ChartSamplesExplorerCS.Gallery
 					{
 						Label l = (Label)control;
 						l.ForeColor = Color.Blue;
-						l.Font = new Font(l.Font.FontFamily,l.Font.Size,FontStyle.Underline);
+						SetLabelFont(l, new Font(l.Font.FontFamily,l.Font.Size,FontStyle.Underline));
 					}
 				}
 			}
@@ -195,7 +203,7 @@ namespace ChartSamplesExplorerCS.Gallery
 					{
 						Label l = (Label)control;
 						l.ForeColor = Color.Blue;
-						l.Font = new Font(l.Font.FontFamily,l.Font.Size,FontStyle.Underline);
+						SetLabelFont(l, new Font(l.Font.FontFamily,l.Font.Size,FontStyle.Underline));
 					}
 				}
 			}
@@ -220,7 +228,7 @@ namespace ChartSamplesExplorerCS.Gallery
 						l.ForeColor = Color.Black;
 						// Omitting the style gives a Regular font, removing the underline set in
 						// MouseEnter.
-						l.Font = new Font(l.Font.FontFamily,l.Font.Size);
+						SetLabelFont(l, new Font(l.Font.FontFamily,l.Font.Size));
 					}
 				}
 			}
@@ -236,7 +244,7 @@ namespace ChartSamplesExplorerCS.Gallery
 					{
 						Label l = (Label)control;
 						l.ForeColor = Color.Black;
-						l.Font = new Font(l.Font.FontFamily,l.Font.Size);
+						SetLabelFont(l, new Font(l.Font.FontFamily,l.Font.Size));
 					}
 				}
 			}
@@ -273,6 +281,17 @@ namespace ChartSamplesExplorerCS.Gallery
 				{
 					MessageBox.Show(this,ex.Message);
 				}
+			}
+		}
+
+		private static void SetLabelFont(Label l, Font font)
+		{
+			Font old = l.Font;
+			l.Font = font;
+			// A label without its own font shows its parent's, which is not ours to dispose.
+			if (!object.ReferenceEquals(old, l.Parent.Font))
+			{
+				old.Dispose();
 			}
 		}
 
