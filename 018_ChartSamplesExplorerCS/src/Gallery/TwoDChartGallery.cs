@@ -73,6 +73,17 @@ namespace ChartSamplesExplorerCS.Gallery
 					components.Dispose();
 				}
 			}
+			// The pictures were loaded from files in Load, so they are this form's to dispose.
+			if (disposing)
+			{
+				foreach (Infragistics.Win.UltraWinEditors.UltraPictureBox box in new Infragistics.Win.UltraWinEditors.UltraPictureBox[] { this.ultraPictureBox1, this.ultraPictureBox2, this.ultraPictureBox3, this.ultraPictureBox4, this.ultraPictureBox5, this.ultraPictureBox6, this.ultraPictureBox7, this.ultraPictureBox8, this.ultraPictureBox9, this.ultraPictureBox10, this.ultraPictureBox11 })
+				{
+					System.Drawing.Image image = box.Image as System.Drawing.Image;
+					box.Image = null;
+					if (image != null)
+						image.Dispose();
+				}
+			}
 			base.Dispose( disposing );
 		}
 
@@ -566,7 +577,7 @@ namespace ChartSamplesExplorerCS.Gallery
 					if( c is Label )
 					{
 						((Label)c).ForeColor = Color.Blue;
-						((Label)c).Font = new Font( ((Label)c).Font.FontFamily,  ((Label)c).Font.Size, FontStyle.Underline);
+						SetLabelFont( (Label)c, FontStyle.Underline );
 					}
 				}
 			}
@@ -585,7 +596,7 @@ namespace ChartSamplesExplorerCS.Gallery
 					if( c is Label )
 					{
 						((Label)c).ForeColor = Color.Blue;
-						((Label)c).Font = new Font( ((Label)c).Font.FontFamily, ((Label)c).Font.Size, FontStyle.Underline);
+						SetLabelFont( (Label)c, FontStyle.Underline );
 					}
 				}
 			}
@@ -607,7 +618,7 @@ namespace ChartSamplesExplorerCS.Gallery
 					if( c is Label )
 					{
 						((Label)c).ForeColor = Color.Black;
-						((Label)c).Font = new Font( ((Label)c).Font.FontFamily,  ((Label)c).Font.Size);
+						SetLabelFont( (Label)c, FontStyle.Regular );
 					}
 				}
 			}
@@ -624,9 +635,19 @@ namespace ChartSamplesExplorerCS.Gallery
 					if( c is Label )
 					{
 						((Label)c).ForeColor = Color.Black;
-						((Label)c).Font = new Font( ((Label)c).Font.FontFamily,  ((Label)c).Font.Size);
+						SetLabelFont( (Label)c, FontStyle.Regular );
 					}
 				}
+			}
+		}
+
+		private void SetLabelFont( Label label, FontStyle style )
+		{
+			Font oldFont = label.Font;
+			label.Font = new Font( oldFont.FontFamily, oldFont.Size, style );
+			if( label.Parent == null || oldFont != label.Parent.Font )
+			{
+				oldFont.Dispose();
 			}
 		}
 
