@@ -63,6 +63,17 @@ namespace ChartSamplesExplorerCS.Gallery
                     components.Dispose();
                 }
 			}
+			// The pictures were loaded from files in Load, so they are this form's to dispose.
+			if (disposing)
+			{
+				foreach (Infragistics.Win.UltraWinEditors.UltraPictureBox box in new Infragistics.Win.UltraWinEditors.UltraPictureBox[] { this.ultraPictureBox1, this.ultraPictureBox2, this.ultraPictureBox3 })
+				{
+					System.Drawing.Image image = box.Image as System.Drawing.Image;
+					box.Image = null;
+					if (image != null)
+						image.Dispose();
+				}
+			}
 			base.Dispose( disposing );
 		}
 
@@ -246,7 +257,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label l = (Label)C;
                         l.ForeColor = Color.Blue;
-                        l.Font = new Font(l.Font.FontFamily, l.Font.Size, FontStyle.Underline);
+                        SetCaptionFont(l, new Font(l.Font.FontFamily, l.Font.Size, FontStyle.Underline));
                     }
                 }
             }
@@ -264,7 +275,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label l = (Label)C;
                         l.ForeColor = Color.Blue;
-                        l.Font = new Font(l.Font.FontFamily, l.Font.Size, FontStyle.Underline);
+                        SetCaptionFont(l, new Font(l.Font.FontFamily, l.Font.Size, FontStyle.Underline));
                     }
                 }
             }
@@ -294,7 +305,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label l = (Label)C;
                         l.ForeColor = Color.Black;
-                        l.Font = new Font(l.Font.FontFamily, l.Font.Size);
+                        SetCaptionFont(l, new Font(l.Font.FontFamily, l.Font.Size));
                     }
                 }
             }
@@ -312,9 +323,19 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label l = (Label)C;
                         l.ForeColor = Color.Black;
-                        l.Font = new Font(l.Font.FontFamily, l.Font.Size);
+                        SetCaptionFont(l, new Font(l.Font.FontFamily, l.Font.Size));
                     }
                 }
+            }
+        }
+
+        private static void SetCaptionFont(Label l, Font font)
+        {
+            Font old = l.Font;
+            l.Font = font;
+            if (!ReferenceEquals(old, Control.DefaultFont) && (l.Parent == null || !ReferenceEquals(old, l.Parent.Font)))
+            {
+                old.Dispose();
             }
         }
         #endregion
