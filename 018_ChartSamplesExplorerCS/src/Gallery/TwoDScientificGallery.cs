@@ -1,4 +1,5 @@
 using System;
+using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
@@ -18,6 +19,19 @@ namespace ChartSamplesExplorerCS.Gallery
         private Label label10;
         private UltraFlowLayoutManager ultraFlowLayoutManager1;
         private IContainer components;
+        private readonly Dictionary<Label, Font> hoverFonts = new Dictionary<Label, Font>();
+
+        private void SetLabelFont(Label label, FontStyle style)
+        {
+            Font old = label.Font;
+            label.Font = new Font(old.FontFamily, old.Size, style);
+            Font created;
+            if (hoverFonts.TryGetValue(label, out created) && ReferenceEquals(created, old))
+            {
+                old.Dispose();
+            }
+            hoverFonts[label] = label.Font;
+        }
 
         #region Constructor
         public TwoDScientificGallery()
@@ -31,6 +45,17 @@ namespace ChartSamplesExplorerCS.Gallery
             if (disposing && components != null)
             {
                 components.Dispose();
+            }
+            // The pictures were loaded from files in Load, so they are this form's to dispose.
+            if (disposing)
+            {
+                foreach (Infragistics.Win.UltraWinEditors.UltraPictureBox box in new Infragistics.Win.UltraWinEditors.UltraPictureBox[] { this.ultraPictureBox1 })
+                {
+                    System.Drawing.Image image = box.Image as System.Drawing.Image;
+                    box.Image = null;
+                    if (image != null)
+                        image.Dispose();
+                }
             }
             base.Dispose(disposing);
         }
@@ -127,7 +152,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label label = (Label)c;
                         label.ForeColor = Color.Blue;
-                        label.Font = new Font(label.Font.FontFamily, label.Font.Size, FontStyle.Underline);
+                        SetLabelFont(label, FontStyle.Underline);
                     }
                 }
             }
@@ -143,7 +168,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label label = (Label)c;
                         label.ForeColor = Color.Blue;
-                        label.Font = new Font(label.Font.FontFamily, label.Font.Size, FontStyle.Underline);
+                        SetLabelFont(label, FontStyle.Underline);
                     }
                 }
             }
@@ -166,7 +191,7 @@ namespace ChartSamplesExplorerCS.Gallery
                         label.ForeColor = Color.Black;
                         // Leaving out the style rebuilds a regular font, which drops the underline
                         // added on hover.
-                        label.Font = new Font(label.Font.FontFamily, label.Font.Size);
+                        SetLabelFont(label, FontStyle.Regular);
                     }
                 }
             }
@@ -182,7 +207,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label label = (Label)c;
                         label.ForeColor = Color.Black;
-                        label.Font = new Font(label.Font.FontFamily, label.Font.Size);
+                        SetLabelFont(label, FontStyle.Regular);
                     }
                 }
 
