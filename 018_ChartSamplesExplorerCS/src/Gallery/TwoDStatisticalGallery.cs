@@ -44,6 +44,18 @@ namespace ChartSamplesExplorerCS.Gallery
             {
                 components.Dispose();
             }
+            if (disposing)
+            {
+                foreach (UltraPictureBox box in new UltraPictureBox[] { ultraPictureBox1, ultraPictureBox2, ultraPictureBox3, ultraPictureBox4 })
+                {
+                    Image image = box != null ? box.Image as Image : null;
+                    if (image != null)
+                    {
+                        box.Image = null;
+                        image.Dispose();
+                    }
+                }
+            }
             base.Dispose(disposing);
         }
 
@@ -251,7 +263,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label label = (Label)c;
                         label.ForeColor = Color.Blue;
-                        label.Font = new Font(label.Font.FontFamily, label.Font.Size, FontStyle.Underline);
+                        SetLabelFont(label, new Font(label.Font.FontFamily, label.Font.Size, FontStyle.Underline));
                     }
                 }
             }
@@ -267,7 +279,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label label = (Label)c;
                         label.ForeColor = Color.Blue;
-                        label.Font = new Font(label.Font.FontFamily, label.Font.Size, FontStyle.Underline);
+                        SetLabelFont(label, new Font(label.Font.FontFamily, label.Font.Size, FontStyle.Underline));
                     }
                 }
             }
@@ -292,7 +304,7 @@ namespace ChartSamplesExplorerCS.Gallery
                         label.ForeColor = Color.Black;
                         // Leaving out the style rebuilds a regular font, which removes the hover
                         // underline.
-                        label.Font = new Font(label.Font.FontFamily, label.Font.Size);
+                        SetLabelFont(label, new Font(label.Font.FontFamily, label.Font.Size));
                     }
                 }
             }
@@ -308,11 +320,20 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label label = (Label)c;
                         label.ForeColor = Color.Black;
-                        label.Font = new Font(label.Font.FontFamily, label.Font.Size);
+                        SetLabelFont(label, new Font(label.Font.FontFamily, label.Font.Size));
                     }
                 }
 
             }
+        }
+
+        private static void SetLabelFont(Label label, Font font)
+        {
+            Font oldFont = label.Font;
+            label.Font = font;
+            // A label without its own font shows its parent's, which is not this label's to dispose.
+            if (!object.ReferenceEquals(oldFont, label.Parent.Font))
+                oldFont.Dispose();
         }
 
         private void picturepanel_Click(object sender, EventArgs e)
