@@ -172,9 +172,9 @@ namespace ColumnSizing
 			// Calculate the new width of the column and ensure its at least 1 pixel
 			int iDX = posCursor.X - _clsColumnResizingInfo.Origin.X;
 
-			// Dragging left by more than the starting width would give a negative width, so it is
+			// Dragging left by the starting width or more would give a width of 0 or less, so it is
 			// pinned to 1: start 80, moved -90 gives 1, not -10.
-			if (Math.Abs(iDX) > _clsColumnResizingInfo.InitialWidth && iDX < 0)
+			if (Math.Abs(iDX) >= _clsColumnResizingInfo.InitialWidth && iDX < 0)
 			{
 				_clsColumnResizingInfo.Column.Width = 1;
 				return;
@@ -246,6 +246,9 @@ namespace ColumnSizing
 		{
 			// The item's value is the manifest resource name and its display text is the library
 			// key; both come from InitializeOptions.
+			if (null == this.cmbAppStyleLibrary.SelectedItem)
+				return;
+
 			this.LoadStyleLibrary(this.cmbAppStyleLibrary.SelectedItem.DisplayText, (cmbAppStyleLibrary.Value).ToString());
 		}
 
