@@ -45,6 +45,7 @@ namespace DataBinding
       InitializeComponent();
 
       // Set event handlers
+      this.Load -= new System.EventHandler(this.Form1Load);
       this.Load += new System.EventHandler(this.Form1Load);
       this.AppointmentGrid.InitializeLayout += new InitializeLayoutEventHandler(this.AppointmentGrid_InitializeLayout);
       this.AppointmentGrid.AfterRowActivate += new EventHandler(this.AppointmentGrid_AfterRowActivate);
@@ -261,7 +262,7 @@ namespace DataBinding
       if ( this.ultraCalendarInfo1.SelectedAppointments.Count > 0 )
       {
         // Prevent the binded DataGrid active row changed event.
-        this.AppointmentGrid.EventManager.SetEnabled( GridEventIds.BeforeRowActivate, false );
+        this.AppointmentGrid.EventManager.SetEnabled( GridEventIds.AfterRowActivate, false );
 
         int index = -1;
         if ( this.ultraCalendarInfo1.SelectedAppointments[0].RecurringAppointmentRoot == null ) // It is a normal appointment.
@@ -275,7 +276,7 @@ namespace DataBinding
 
         ( (CurrencyManager)this.BindingContext[this._scheduleData, "Appointments"] ).Position = index;
 
-        this.AppointmentGrid.EventManager.SetEnabled( GridEventIds.BeforeRowActivate, true );
+        this.AppointmentGrid.EventManager.SetEnabled( GridEventIds.AfterRowActivate, true );
       }
     }
 
@@ -478,7 +479,7 @@ namespace DataBinding
         row["StartDateTime"] = start;
         row["EndDateTime"] = end;
 
-        owner = Rnd.Next( 0, Owners.Length-1 );
+        owner = Rnd.Next( 0, Owners.Length );
         row["OwnerKey"] = Owners[owner];
 
         appointmentTable.Rows.Add( row );
