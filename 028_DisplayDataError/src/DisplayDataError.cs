@@ -103,8 +103,8 @@ namespace DisplayDataError
             // initialization of the same row.
             if (DBNull.Value == resultValue)
             {
-                error = padr.CellError;
-                cellError = padr.RowError;
+                error = padr.RowError;
+                cellError = padr.CellError;
             }
 
             // The cast holds because the grid is bound to a DataTable, whose list objects are
