@@ -1524,7 +1524,7 @@ namespace UltraDockingDemo
 
 		/// <summary>
 		/// Saves the current layout as XML. FileMode.Create overwrites an existing file. Any
-		/// failure is swallowed silently, and the stream is closed in every case.
+		/// failure is shown to the user in a message box, and the stream is closed in every case.
 		/// </summary>
 		private void menuItemSaveLayout_Click(object sender, System.EventArgs e)
 		{
@@ -1538,8 +1538,9 @@ namespace UltraDockingDemo
                 fileStream = new FileStream(filePath, FileMode.Create, FileAccess.ReadWrite, FileShare.None);
                 this.ultraDockManager1.SaveAsXML(fileStream);
             }
-            catch
+            catch (Exception ex)
             {
+                MessageBox.Show(this, ex.Message, this.Text, MessageBoxButtons.OK, MessageBoxIcon.Error);
             }
 			finally
 			{
