@@ -530,10 +530,10 @@ namespace DrawFiltersAndCreationFilters_CSharp
             if (false == this.ptArrow.IsEmpty && false == this.arrowColor.IsEmpty && null != this.ctrlContainingItemToPointAt)
             {
                 // The point is relative to the containing control, but the cue form needs screen
-                // coordinates. This overwrites ptArrow with the converted value.
-                this.ptArrow = this.ctrlContainingItemToPointAt.PointToScreen(this.ptArrow);
+                // coordinates. The converted value is kept in a local, so ptArrow stays relative.
+                Point ptScreen = this.ctrlContainingItemToPointAt.PointToScreen(this.ptArrow);
 
-                this.visualCue = new Infragistics.Samples.Utilities.VisualCueForm(this.orientation, this.ptArrow, this.arrowColor, 1500);
+                this.visualCue = new Infragistics.Samples.Utilities.VisualCueForm(this.orientation, ptScreen, this.arrowColor, 1500);
                 this.visualCue.Show();
             }
         }
