@@ -93,6 +93,8 @@ namespace Infragistics.Samples.Utilities
 		/// </summary>
 		protected override void Dispose( bool disposing )
 		{
+			if( disposing )
+				timer.Dispose();
 			if( disposing && components != null )
 				components.Dispose();
 			base.Dispose( disposing );
@@ -157,7 +159,7 @@ namespace Infragistics.Samples.Utilities
 				// Each tick lowers Opacity by 0.1, so ten ticks fade the form out. A duration of
 				// 2000 gives a 200 ms interval, about two seconds in all. A duration of zero or
 				// less starts no timer, so the form stays until it is clicked.
-				timer.Interval = duration/10;
+				timer.Interval = Math.Max(1, duration/10);
 				timer.Enabled = true;
 			}
 
@@ -191,6 +193,7 @@ namespace Infragistics.Samples.Utilities
 			// zero.
 			if ( this.Opacity <= 0 )
 			{
+				timer.Enabled = false;
 				Close();
 			}
 		}
