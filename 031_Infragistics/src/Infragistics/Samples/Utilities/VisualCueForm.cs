@@ -38,6 +38,7 @@ namespace Infragistics.Samples.Utilities
 		{
 			if( disposing )
 			{
+				timer.Dispose();
 				if(components != null)
 				{
 					components.Dispose();
@@ -117,7 +118,7 @@ namespace Infragistics.Samples.Utilities
 			if (this.duration > 0)
 			{
 				timer.Tick		+= new EventHandler(this.OnTimerTick);
-				timer.Interval	= this.duration / 10;
+				timer.Interval	= Math.Max(1, this.duration / 10);
 				timer.Enabled	= true;
 			}			
 			// StartPosition is Manual, so the Location set here is kept.
@@ -143,7 +144,10 @@ namespace Infragistics.Samples.Utilities
 			this.Opacity -= 10 * .01;
 			// The Opacity setter clamps at 0, so this is reached after ten ticks.
 			if (this.Opacity <= 0.0)
+			{
+				this.timer.Enabled = false;
 				this.Close();
+			}
 		}
 	
 		// Calculate the proper size and location for the Visual Cue Form,
