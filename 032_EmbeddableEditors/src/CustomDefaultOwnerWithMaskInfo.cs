@@ -115,10 +115,9 @@ namespace EmbeddableEditors
             // May be null when MaskInput was never set; it is passed through unchanged.
             mask = this.MaskInput;
             displayMode = this.MaskDisplayStyle;
-            // Returns false even though every out value is filled, so callers that honour the
-            // return value treat this owner as supplying no mask. MaskInput, MaskDisplayStyle and
-            // the values above take effect only for callers that read the out values regardless.
-            return false;
+            // Returns true since every out value is filled, so callers that honour the return
+            // value use MaskInput, MaskDisplayStyle and the values above.
+            return true;
         }
 
         /// <summary>
