@@ -371,7 +371,10 @@ namespace EmbeddableEditors
 			// A single detail line needs no row separators. Returning early also skips the base
 			// call, so child text is drawn only through the normal element paint.
 			if(rows == null || rows.GetLength(0) == 1)
+			{
+				pen.Dispose();
 				return;
+			}
 
 			int nextTop = rect.Top + EmbeddableEditors.OrderDetailsRenderer.ROW_HEIGHT * 2;
 
@@ -386,6 +389,8 @@ namespace EmbeddableEditors
 				nextTop += EmbeddableEditors.OrderDetailsRenderer.ROW_HEIGHT;
 			}
 			
+			pen.Dispose();
+
 			// Call base method to allow child elements to draw
 			//
 			base.DrawForeground(ref drawParams);
