@@ -128,8 +128,8 @@ namespace EmbeddableEditors
 						break;
 				}
 
-			// Returning false still hands the mask set above back through the out parameter.
-			return false;
+			// Returning true tells the caller the mask set above should be used.
+			return mask != null;
 		}
 
 		public override bool ResolveAppearance(object ownerContext, ref AppearanceData appearance, ref AppearancePropFlags requestedProps, EmbeddableEditorArea area, bool hotTracking, string customArea)
