@@ -1,6 +1,7 @@
 namespace Infragistics.Win.UltraWinTree.Samples
 {
     using System;
+    using System.Collections.Generic;
     using System.Drawing;
     using System.ComponentModel;
     using System.Windows.Forms;
@@ -41,6 +42,8 @@ namespace Infragistics.Win.UltraWinTree.Samples
         private UltraToolbarsDockArea _UltraTreePropertyGrid_Toolbars_Dock_Area_Bottom;
 
         private ReflectionSupport _reflectionSupport;
+
+        private List<object> _expandedObjects = new List<object>();
 
         /// <summary>
         /// Starts false to match the Alphabetic button, which is checked when the control is built.
@@ -297,6 +300,7 @@ namespace Infragistics.Win.UltraWinTree.Samples
             // current object. Without this, a new object would be listed with the previous
             // object's properties.
             _reflectionSupport = null;
+            _expandedObjects.Clear();
 
             
             // A null object leaves the tree with no nodes and no columns.
@@ -418,8 +422,8 @@ namespace Infragistics.Win.UltraWinTree.Samples
         }
 
         /// <summary>
-        /// Expansion depth is limited only by the ancestor check, so a deep graph without loops is
-        /// expanded completely.
+        /// Each object is expanded into sub-nodes at most once per tree; later occurrences are shown
+        /// as leaf values.
         /// </summary>
         private void AddSubObjects(UltraTreeNode node, object subObject, UltraTreeColumnSet columnSet)
         {
@@ -437,6 +441,13 @@ namespace Infragistics.Win.UltraWinTree.Samples
             // expanded.
             if (!type.IsClass || type == typeof(String))
                 return;
+
+            for (int j = 0; j < _expandedObjects.Count; j++)
+            {
+                if (object.ReferenceEquals(_expandedObjects[j], subObject))
+                    return;
+            }
+            _expandedObjects.Add(subObject);
 
             ReflectionSupport r = new ReflectionSupport(subObject);
 
