@@ -522,7 +522,7 @@ public partial class CustomerForm : System.Windows.Forms.Form
             this.homeTileControl.Appearance = appearance141;
             resources.ApplyResources(this.homeTileControl, "homeTileControl");
             this.homeTileControl.MaximumColumns = 3;
-            this.homeTileControl.MinimumTileSize = new System.Drawing.Size(251, 180);
+            this.homeTileControl.MinimumTileSize = new System.Drawing.Size(250, 180);
             this.homeTileControl.Name = "homeTileControl";
             this.homeTileControl.NormalModeDimensions = new System.Drawing.Size(0, 0);
             this.homeTileControl.TileSettings.MaximumSize = new System.Drawing.Size(250, 181);
