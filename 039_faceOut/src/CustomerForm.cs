@@ -113,7 +113,9 @@ namespace faceOut {
 
             try {
                 // On failure the message is shown and the style name stays at the no-style text.
-                StyleManager.Load(new FileStream(LocalStyleLibrariesFolder.FullName + "\\Metro.isl", FileMode.Open));
+                using (var styleStream = new FileStream(LocalStyleLibrariesFolder.FullName + "\\Metro.isl", FileMode.Open)) {
+                    StyleManager.Load(styleStream);
+                }
                 CurrentStyle.CurrentStyleName = "Metro";
             }
             catch (Exception ex) {
@@ -411,9 +413,9 @@ namespace faceOut {
                         //**Hack for Windows decimal separator property values
                         string unitPriceOrder = order.Freight;
                         string quantityValue = order.OrderID;
-                        // Only cultures whose name contains "fr" get '.' turned into ','. Other
+                        // Only cultures whose decimal separator is ',' get '.' turned into ','. Other
                         // cultures parse the raw text with the current culture.
-                        if (Thread.CurrentThread.CurrentCulture.Name.Contains("fr")) {
+                        if (Thread.CurrentThread.CurrentCulture.NumberFormat.NumberDecimalSeparator == ",") {
                             unitPriceOrder = unitPriceOrder.Replace('.', ',');
                             quantityValue = quantityValue.Replace('.', ',');
                         }
@@ -450,7 +452,7 @@ namespace faceOut {
                                     string UnitPrice = od.Quantity;
                                     string Quantity = od.UnitPrice;
 
-                                    if (Thread.CurrentThread.CurrentCulture.Name.Contains("fr")) {
+                                    if (Thread.CurrentThread.CurrentCulture.NumberFormat.NumberDecimalSeparator == ",") {
                                         UnitPrice = UnitPrice.Replace('.', ',');
                                         Quantity = Quantity.Replace('.', ',');
                                     }
@@ -603,8 +605,8 @@ namespace faceOut {
             ((Infragistics.UltraGauge.Resources.GaugeMarker)((Infragistics.UltraGauge.Resources.LinearGauge)ultraGauge1.Gauges[3]).Scales[0].Markers[0]).Value = average;
             ((Infragistics.UltraGauge.Resources.GaugeMarker)((Infragistics.UltraGauge.Resources.LinearGauge)ultraGauge2.Gauges[3]).Scales[0].Markers[0]).Value = average * 1.2;
 
-            ((Infragistics.UltraGauge.Resources.GaugeMarker)((Infragistics.UltraGauge.Resources.LinearGauge)ultraGauge1.Gauges[4]).Scales[0].Markers[0]).Value = average * _randomGen.Next(50, 200) / 100;
-            ((Infragistics.UltraGauge.Resources.GaugeMarker)((Infragistics.UltraGauge.Resources.LinearGauge)ultraGauge2.Gauges[4]).Scales[0].Markers[0]).Value = average * _randomGen.Next(100) / 100;
+            ((Infragistics.UltraGauge.Resources.GaugeMarker)((Infragistics.UltraGauge.Resources.LinearGauge)ultraGauge1.Gauges[4]).Scales[0].Markers[0]).Value = average * _randomGen.Next(50, 200) / 100d;
+            ((Infragistics.UltraGauge.Resources.GaugeMarker)((Infragistics.UltraGauge.Resources.LinearGauge)ultraGauge2.Gauges[4]).Scales[0].Markers[0]).Value = average * _randomGen.Next(100) / 100d;
 
             ultraChart1.DataSource = table;
             ultraChart1.DataBind();
