@@ -61,13 +61,15 @@ namespace faceOut
         public string LastPaymentReceived { get; set; }
 
         private bool _isActiveTile = false;
+        private string _inactiveStyleSetName = "";
         public bool IsActiveTile { get { return _isActiveTile; }
                                    set
                                     {
+                                        if (!_isActiveTile) _inactiveStyleSetName = foTilePanel.StyleSetName;
                                         _isActiveTile = value;
                                         // Only the background picture box changes style set; the
                                         // labels keep their own.
-                                        foTilePanel.StyleSetName = value? "ActiveTileStyleSet" : "";
+                                        foTilePanel.StyleSetName = value? "ActiveTileStyleSet" : _inactiveStyleSetName;
                                     } }
         public int Index { get; set; }
 
