@@ -133,7 +133,7 @@ namespace File_Editor_CS {
             // 
             // SaveFileDialog1
             // 
-            this.SaveFileDialog1.DefaultExt = "rtf";
+            this.SaveFileDialog1.DefaultExt = "png";
             this.SaveFileDialog1.FileName = "doc1";
             resources.ApplyResources(this.SaveFileDialog1, "SaveFileDialog1");
             // 
@@ -339,7 +339,6 @@ namespace File_Editor_CS {
         }
 
         private void Save(string FileName) {
-            HasFileName = true;
             PictureBox1.Image.Save(FileName);
 
             //Add to MRU list.
@@ -353,6 +352,7 @@ namespace File_Editor_CS {
                 ListMru.ListToolItems.Insert(0, Fi.FullName, Fi.Name);
             }
             Text = Fi.FullName;
+            HasFileName = true;
         }
 
         private void PictureBox1_MouseDown(object sender, System.Windows.Forms.MouseEventArgs e) {
@@ -374,6 +374,8 @@ namespace File_Editor_CS {
 
             try {
                 if (StartingPoint.X != -1 & StartingPoint.Y != -1) {
+                    if (g != null)
+                        g.Dispose();
                     g = System.Drawing.Graphics.FromImage(ImageBuffer);
                 } else {
                     return;
@@ -382,6 +384,8 @@ namespace File_Editor_CS {
                     ctl = ((Infragistics.Win.UltraWinToolbars.PopupColorPickerTool)WhiteBoardUltraToolbarsManager.Tools["ForeColor"]);
                 } else if (e.Button == System.Windows.Forms.MouseButtons.Right) {
                     ctl = (Infragistics.Win.UltraWinToolbars.PopupColorPickerTool)WhiteBoardUltraToolbarsManager.Tools["Secondary Color"];
+                } else {
+                    return;
                 }
                 // The tag starts as the string "1" from the designer, and becomes an int once a
                 // thickness is picked from the list, so both forms must be read. For example, "1"
@@ -427,6 +431,7 @@ namespace File_Editor_CS {
 
         private void PictureBox1_Resize(object sender, System.EventArgs e) {
             System.Drawing.Bitmap TemporaryBuffer = null;
+            System.Drawing.Bitmap OldBuffer = ImageBuffer;
             // A minimized or collapsed picture box has zero size, and a bitmap cannot be created
             // with a zero dimension.
             if (PictureBox1.Width < 1 | PictureBox1.Height < 1)
@@ -441,13 +446,18 @@ namespace File_Editor_CS {
                 // its own size in the top-left corner of the new white buffer.
                 TemporaryBuffer = (System.Drawing.Bitmap)ImageBuffer.Clone();
             }
-            ImageBuffer = new System.Drawing.Bitmap(PictureBox1.Width, PictureBox1.Height);
+            ImageBuffer = new System.Drawing.Bitmap(System.Math.Max(PictureBox1.Width, TemporaryBuffer == null ? 0 : TemporaryBuffer.Width), System.Math.Max(PictureBox1.Height, TemporaryBuffer == null ? 0 : TemporaryBuffer.Height));
+            if (g != null)
+                g.Dispose();
             g = System.Drawing.Graphics.FromImage(ImageBuffer);
             g.Clear(System.Drawing.Color.White);
             if (!(TemporaryBuffer == null)) {
                 g.DrawImage(TemporaryBuffer, new System.Drawing.Rectangle(0, 0, TemporaryBuffer.Width, TemporaryBuffer.Height));
+                TemporaryBuffer.Dispose();
             }
             PictureBox1.Image = ImageBuffer;
+            if (OldBuffer != null)
+                OldBuffer.Dispose();
         }
 
         private void LineThicknessListBox_DrawItem(object sender, System.Windows.Forms.DrawItemEventArgs e) {
