@@ -93,7 +93,9 @@ namespace Infragistics.Controls.Maps.XamNetworkNodeDesign
 				// comparison is case-sensitive. Any other host process, including a designer
 				// surrogate process, takes the non-VS branch in
 				// ConstructToolboxBrowsableAttribute.
-				bool isVS = Process.GetCurrentProcess().MainModule.ModuleName.Equals("devenv.exe");
+				bool isVS;
+				using (Process currentProcess = Process.GetCurrentProcess())
+					isVS = currentProcess.MainModule.ModuleName.Equals("devenv.exe");
 				// Computed once per table build and shared by every call below, so all types in
 				// one table get the same style of attribute.
 				bool DoesToolboxBrowsableBehaviorExist = ToolboxBrowsableBehaviorType!=null;
@@ -513,10 +515,11 @@ namespace Infragistics.Controls.Maps.XamNetworkNodeDesign
 					, "MouseEventArgs"
 					, new DescriptionAttribute(SR.GetString("NetworkNodeMouseWheelEventArgs_MouseEventArgs_Property"))
 					, new DisplayNameAttribute("MouseEventArgs"));
-				// The supporting node control is hidden inside Visual Studio, and is manually
-				// addable only if the behavior enum exists. Outside Visual Studio it appears only
-				// when the supporting-controls asset-library string is non-empty. That string is
-				// also its toolbox category, so it stays separate from the main control's group.
+				// The supporting node control is hidden inside Visual Studio, like the other parts'
+				// supporting controls: disabled if the behavior enum exists, else not browsable.
+				// Outside Visual Studio it appears only when the supporting-controls asset-library
+				// string is non-empty. That string is also its toolbox category, so it stays
+				// separate from the main control's group.
 				attr = ConstructToolboxBrowsableAttribute(isVS, DoesToolboxBrowsableBehaviorExist, true, false, !string.IsNullOrEmpty(SR.GetString("XamNetworkNodeSupportingControlsAssetLibrary")));
 				builder.AddCustomAttributes("Infragistics.Controls.Maps.NetworkNodeNodeControl", attr, new ToolboxCategoryAttribute(SR.GetString("XamNetworkNodeSupportingControlsAssetLibrary")));
 				builder.AddCustomAttributes("Infragistics.Controls.Maps.NetworkNodeNodeControl"
