@@ -88,10 +88,13 @@ namespace Infragistics.Controls.Charts.XamFinancialChartDesign
 		{
 			get
 			{
-				var process = Process.GetCurrentProcess();
-				// String.Equals without a comparison argument is ordinal and case-sensitive, so
-				// only the exact module name "devenv.exe" counts as Visual Studio.
-				var currentRunningProcessIsVs = process.MainModule.ModuleName.Equals("devenv.exe");
+				bool currentRunningProcessIsVs;
+				using (var process = Process.GetCurrentProcess())
+				{
+					// String.Equals without a comparison argument is ordinal and case-sensitive, so
+					// only the exact module name "devenv.exe" counts as Visual Studio.
+					currentRunningProcessIsVs = process.MainModule.ModuleName.Equals("devenv.exe");
+				}
 
 				// This is true only when the reflection lookup in the static initializer found the
 				// enum type.
