@@ -101,7 +101,11 @@ namespace Infragistics.Controls.Maps.XamOrgChartDesign
 				// including a designer running in its own process, takes the non-VS branch of
 				// ConstructToolboxBrowsableAttribute. The check runs again on every read of
 				// AttributeTable.
-				bool isVS = Process.GetCurrentProcess().MainModule.ModuleName.Equals("devenv.exe"); 
+				bool isVS;
+				using (Process currentProcess = Process.GetCurrentProcess())
+				{
+					isVS = currentProcess.MainModule.ModuleName.Equals("devenv.exe");
+				}
                 bool supportsToolboxBrowsableBehavior = (ToolboxBrowsableBehaviorType != null);
 
 				// A single builder collects all entries, and CreateTable at the end returns them
