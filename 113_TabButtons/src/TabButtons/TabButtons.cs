@@ -60,7 +60,7 @@ namespace TabButtons
         private void Form1Load(object sender, System.EventArgs e)
         {
             this.InitializeForm();
-            // Adds 9 tabs, not 10; see CreateTabs.
+            // Adds 10 tabs; see CreateTabs.
             this.CreateTabs(10);
 
             LoadEnumsIntoCombo(this.cmbNewTabBtnLocation, typeof(NewTabButtonLocation));
@@ -266,9 +266,9 @@ namespace TabButtons
 		/// to the predfined tabs in the design.</param>
 		public void CreateTabs(int tabCount)
 		{
-			// Starts at 1 and stops before tabCount, so it adds tabCount - 1 tabs. For 10, keys
-			// run "Tab1" to "Tab9".
-			for (int tabIndex = 1; tabIndex < tabCount; tabIndex++)
+			// Starts at 1 and runs through tabCount, so it adds tabCount tabs. For 10, keys
+			// run "Tab1" to "Tab10".
+			for (int tabIndex = 1; tabIndex <= tabCount; tabIndex++)
 			{
 				this.ultraTabControl1.Tabs.Add("Tab" + tabIndex,
                     Properties.Resources.Tab + " " + tabIndex);
