@@ -62,12 +62,14 @@ namespace Infragistics.Samples
 			spreadsheet.Dock = DockStyle.Fill;
 
 			// The name must match the embedded resource exactly.
-			Workbook workbook = Workbook.Load(this.GetType().Assembly.GetManifestResourceStream("Infragistics.Samples.Book1.xlsx"));
+			Workbook workbook;
+			using (System.IO.Stream stream = this.GetType().Assembly.GetManifestResourceStream("Infragistics.Samples.Book1.xlsx"))
+				workbook = Workbook.Load(stream);
 			Worksheet worksheet = workbook.Worksheets[0];
 
 			worksheet.SortSettings.SortType = WorksheetSortType.Normal;
 			worksheet.SortSettings.CaseSensitive = true;
-			worksheet.SortSettings.SetRegion("R4C2:R11C9", CellReferenceMode.A1);
+			worksheet.SortSettings.SetRegion("R4C2:R11C9", CellReferenceMode.R1C1);
 			// Relative column 0 matches the drop-down's initial index of 0.
 			worksheet.SortSettings.SortConditions.Add(new RelativeIndex(0), new OrderedSortCondition(SortDirection.Ascending));
 
