@@ -19,9 +19,11 @@ namespace Infragistics.Controls.Charts.XamDiagramDesign
                 // "devenv.exe". The check is case-sensitive and ordinal, so any other host, or a
                 // different casing, leaves it false.
                 bool isDesignEnvironment = false;
-                Process process = Process.GetCurrentProcess();
-                if (process.MainModule.ModuleName.Equals("devenv.exe"))
-                    isDesignEnvironment = true;
+                using (Process process = Process.GetCurrentProcess())
+                {
+                    if (process.MainModule.ModuleName.Equals("devenv.exe"))
+                        isDesignEnvironment = true;
+                }
 				// Only whether this is null is used below. It is passed as the second argument of
 				// every ConstructToolboxBrowsableAttribute call.
 				Type appAssemblyBoundType = ToolboxBrowsableBehaviorType;
