@@ -54,7 +54,8 @@ namespace Infragistics.Samples
             // Add new unbound columns to handle option column style in UI.
             layout.Bands[0].Columns.Add("Option").DataType = typeof(bool);
             // Indexing Bands[1] throws unless the data source supplies a second level.
-            layout.Bands[1].Columns.Add("Option").Style = ColumnStyle.RadioButton;
+            layout.Bands[1].Columns.Add("Option").DataType = typeof(bool);
+            layout.Bands[1].Columns["Option"].Style = ColumnStyle.RadioButton;
         }
 
         /// <summary>
