@@ -88,7 +88,9 @@ namespace Infragistics.Controls.GaugesDesign {
                 // The main module's file name identifies the hosting designer. The comparison
                 // below is exact and case-sensitive, so any other host name, or a different
                 // casing, counts as not Visual Studio.
-                string processName = Process.GetCurrentProcess().MainModule.ModuleName;
+                string processName;
+                using (Process currentProcess = Process.GetCurrentProcess())
+                    processName = currentProcess.MainModule.ModuleName;
                 bool isInVisualStudio = processName.Equals("devenv.exe");
                 // True only when the reflection lookup at class load found the behaviour enum in
                 // the loaded extensibility assembly.
