@@ -19,6 +19,7 @@ namespace Infragistics.Samples
 			if (null != stream)
 			{
 				StyleManager.Load(stream);
+				stream.Dispose();
 			}
 
 			Application.EnableVisualStyles();
