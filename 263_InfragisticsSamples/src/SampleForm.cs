@@ -48,7 +48,9 @@ namespace Infragistics.Samples
 			var spreadsheet = new UltraSpreadsheet { Dock = DockStyle.Fill };
 
 			// Load the xlsx file.
-			var wb = Workbook.Load(this.GetType().Assembly.GetManifestResourceStream("Infragistics.Samples.Book1.xlsx"));
+			Workbook wb;
+			using (Stream stream = this.GetType().Assembly.GetManifestResourceStream("Infragistics.Samples.Book1.xlsx"))
+				wb = Workbook.Load(stream);
 
 			// Modify some properties of the sheet.
 			Worksheet worksheet = wb.Worksheets[0];
