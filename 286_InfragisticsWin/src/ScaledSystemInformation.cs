@@ -134,8 +134,7 @@ namespace Infragistics.Win
                     return new string[] { "SM_CXDOUBLECLK", "SM_CYDOUBLECLK" };
 
                 case "DragSize":
-                    // Drag size is built from the same metrics as the double-click size.
-                    return new string[] { "SM_CXDOUBLECLK", "SM_CYDOUBLECLK" };
+                    return new string[] { "SM_CXDRAG", "SM_CYDRAG" };
 
                 case "FixedFrameBorderSize":
                     return new string[] { "SM_CXFIXEDFRAME", "SM_CYFIXEDFRAME" };
@@ -204,17 +203,13 @@ namespace Infragistics.Win
                     return new string[] { "SM_CXMENUSIZE", "SM_CYMENUSIZE" };
 
                 case "MenuCheckSize":
-                    // Both entries name the same metric, so the width and height come from the
-                    // same value.
-                    return new string[] { "SM_CXMENUCHECK", "SM_CXMENUCHECK" };
+                    return new string[] { "SM_CXMENUCHECK", "SM_CYMENUCHECK" };
 
                 case "MenuHeight":
                     return new string[] { "SM_CYMENU" };
 
                 case "MinimumWindowSize":
-                    // Minimum window size is built from the same metrics as the minimized window
-                    // size.
-                    return new string[] { "SM_CXMINIMIZED", "SM_CYMINIMIZED" };
+                    return new string[] { "SM_CXMIN", "SM_CYMIN" };
 
                 case "MinWindowTrackSize":
                     return new string[] { "SM_CXMINTRACK", "SM_CYMINTRACK" };
@@ -370,21 +365,20 @@ namespace Infragistics.Win
 
         #region GetDragSize
         /// <summary>
-        /// Returns the value of SM_CXDOUBLECLK and SM_CYDOUBLECLK.
+        /// Returns the value of SM_CXDRAG and SM_CYDRAG.
         /// </summary>
         public static System.Drawing.Size GetDragSize(Control control)
         {
             int width;
-            // This reads the double-click metrics and not the drag metrics, so on this path it
-            // matches GetDoubleClickSize. Only the fallback reads DragSize.
-            if (!NativeWindowMethods.TryGetSystemMetricsForDpiApi(NativeWindowMethods.SystemMetric.SM_CXDOUBLECLK, control, out width))
+            // This reads the drag metrics, the same values the fallback reads through DragSize.
+            if (!NativeWindowMethods.TryGetSystemMetricsForDpiApi(NativeWindowMethods.SystemMetric.SM_CXDRAG, control, out width))
             {
                 // Fall back to base implementation, deal with DPI awareness
                 return GetMonitorDpiScaledValueForSystemDpiScaledValue(control, SystemInformation.DragSize);
             }
 
             int height = 0;
-            NativeWindowMethods.TryGetSystemMetricsForDpiApi(NativeWindowMethods.SystemMetric.SM_CYDOUBLECLK, control, out height);
+            NativeWindowMethods.TryGetSystemMetricsForDpiApi(NativeWindowMethods.SystemMetric.SM_CYDRAG, control, out height);
             return new System.Drawing.Size(width, height);
         }
         #endregion
@@ -654,9 +648,8 @@ namespace Infragistics.Win
             }
 
             int height = 0;
-            // The height is read from the same metric as the width, so the result is always
-            // square.
-            NativeWindowMethods.TryGetSystemMetricsForDpiApi(NativeWindowMethods.SystemMetric.SM_CXMENUCHECK, control, out height);
+            // The height is read from the vertical metric.
+            NativeWindowMethods.TryGetSystemMetricsForDpiApi(NativeWindowMethods.SystemMetric.SM_CYMENUCHECK, control, out height);
             return new System.Drawing.Size(width, height);
         }
         #endregion
@@ -718,20 +711,20 @@ namespace Infragistics.Win
 
         #region GetMinimumWindowSize
         /// <summary>
-        /// Returns the value of SM_CXMINIMIZED and SM_CYMINIMIZED
+        /// Returns the value of SM_CXMIN and SM_CYMIN
         /// </summary>
         public static System.Drawing.Size GetMinimumWindowSize(Control control)
         {
             int width;
-            // Reads the minimized-window metrics. Only the fallback reads MinimumWindowSize.
-            if (!NativeWindowMethods.TryGetSystemMetricsForDpiApi(NativeWindowMethods.SystemMetric.SM_CXMINIMIZED, control, out width))
+            // Reads the minimum window metrics, the same values the fallback reads through MinimumWindowSize.
+            if (!NativeWindowMethods.TryGetSystemMetricsForDpiApi(NativeWindowMethods.SystemMetric.SM_CXMIN, control, out width))
             {
                 // Fall back to base implementation, deal with DPI awareness
                 return GetMonitorDpiScaledValueForSystemDpiScaledValue(control, SystemInformation.MinimumWindowSize);
             }
 
             int height = 0;
-            NativeWindowMethods.TryGetSystemMetricsForDpiApi(NativeWindowMethods.SystemMetric.SM_CYMINIMIZED, control, out height);
+            NativeWindowMethods.TryGetSystemMetricsForDpiApi(NativeWindowMethods.SystemMetric.SM_CYMIN, control, out height);
             return new System.Drawing.Size(width, height);
         }
         #endregion
