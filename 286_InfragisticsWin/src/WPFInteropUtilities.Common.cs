@@ -43,9 +43,9 @@ namespace Infragistics.Win
         #endregion
 
         /// <summary>
-        /// Set at the start of the first scan, so the scan runs only once. If WPF loads after that
-        /// first call, its assemblies are never picked up, and every type getter keeps returning
-        /// null.
+        /// Set once a scan has found all four assemblies, or when a scan fails with a
+        /// SecurityException. Until then each call scans again, so assemblies loaded later are
+        /// picked up.
         /// </summary>
         private static bool assembliesResolved = false;
         private static Assembly assemblyPresentationCore;
@@ -104,8 +104,8 @@ namespace Infragistics.Win
         {
             get
             {
-                // A failed type lookup is repeated on each access, but the assembly scan behind it
-                // is not.
+                // A failed type lookup is repeated on each access, and so is the assembly scan
+                // behind it until all four assemblies have been found.
                 if (WPFInteropUtilities.typeApplication == null)
                 {
                     Assembly asm = WPFInteropUtilities.AssemblyPresentationFramework;
@@ -219,10 +219,6 @@ namespace Infragistics.Win
             if (assembliesResolved)
                 return;
 
-            // Set before the try block, so a SecurityException during the scan does not cause
-            // another attempt.
-            WPFInteropUtilities.assembliesResolved = true;
-
             try
             {
                 if (Utilities.CanAssert)
@@ -257,10 +253,17 @@ namespace Infragistics.Win
 
 
                 }
+
+                WPFInteropUtilities.assembliesResolved =
+                    null != WPFInteropUtilities.assemblyPresentationCore &&
+                    null != WPFInteropUtilities.assemblyPresentationFramework &&
+                    null != WPFInteropUtilities.assemblyWindowsBase &&
+                    null != WPFInteropUtilities.assemblyWindowsFormsIntegration;
             }
             catch ( SecurityException )
             {
-
+                // A SecurityException during the scan does not cause another attempt.
+                WPFInteropUtilities.assembliesResolved = true;
             }
 
         }
