@@ -535,12 +535,12 @@ namespace Infragistics.Samples
 			{
 				RTFDocumentForm documentForm = form as RTFDocumentForm;
 			}
-			else if ((form as WhiteBoardForm).FullFileName != null)
+			else if ((form as WhiteBoardForm).FullFileName == null)
 			{
 				return;
 			}
 
-			e.Tab.PersistedInfo = e.Tab.Form.Text;
+			e.Tab.PersistedInfo = (form is RTFDocumentForm) ? (form as RTFDocumentForm).fullFileName : (form as WhiteBoardForm).FullFileName;
 		}
 
 		private void InitializeTabbedMdiState()
