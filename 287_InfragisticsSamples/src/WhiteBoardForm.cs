@@ -100,6 +100,7 @@ namespace Infragistics.Samples
                 case "Clear":
                     // The buffer is the displayed image, so clearing it and refreshing is enough
                     // to blank the canvas.
+                    g?.Dispose();
                     g = Graphics.FromImage( ImageBuffer );
                     g.Clear(Color.White);
                     pictureBox1.Refresh();
@@ -192,6 +193,7 @@ namespace Infragistics.Samples
             {
                 if ((StartingPoint.X != -1) && (StartingPoint.Y != -1))
                 {
+                    g?.Dispose();
                     g = Graphics.FromImage(ImageBuffer);
 
                     // If the left mouse button is down, we are using the primary color
@@ -298,7 +300,7 @@ namespace Infragistics.Samples
             }
 
             // Store the new size
-            OriginalSize = (Size)this.ClientSize;
+            OriginalSize = new Size(Math.Max(OriginalSize.Width, this.ClientSize.Width), Math.Max(OriginalSize.Height, this.ClientSize.Height));
 
             // If there is a previously loaded image or drawing on our buffer
             if (ImageBuffer != null)
@@ -308,9 +310,10 @@ namespace Infragistics.Samples
             }
 
             // Create a new buffer
-            ImageBuffer = new Bitmap(pictureBox1.Width, pictureBox1.Height);
+            ImageBuffer = new Bitmap(Math.Max(pictureBox1.Width, currentimage == null ? 0 : currentimage.Width), Math.Max(pictureBox1.Height, currentimage == null ? 0 : currentimage.Height));
 
             // Initialize it to white
+            g?.Dispose();
             g = Graphics.FromImage(ImageBuffer);
             g.Clear(Color.White);
 
@@ -319,6 +322,7 @@ namespace Infragistics.Samples
             {
                 // Draw it on top of the buffer
                 g.DrawImage(currentimage, new Rectangle(0, 0, currentimage.Width, currentimage.Height));
+                currentimage.Dispose();
             }
 
             // Update the output
