@@ -134,9 +134,9 @@ namespace Infragistics.Samples.DrawFilters
 			if (day.IsWorkDay == false)
 				return false;
 
-			// Both bounds are inclusive: with a 17:00 end time, a slot starting at 17:00 still
-			// counts as working.
-			if (date.TimeOfDay < day.WorkDayStartTime.TimeOfDay || date.TimeOfDay > day.WorkDayEndTime.TimeOfDay)
+			// The start bound is inclusive and the end bound exclusive: with a 17:00 end time, a
+			// slot starting at 17:00 does not count as working.
+			if (date.TimeOfDay < day.WorkDayStartTime.TimeOfDay || date.TimeOfDay >= day.WorkDayEndTime.TimeOfDay)
 				return false;
 
 			return true;
