@@ -69,6 +69,10 @@ namespace Infragistics.Samples.Utilities
 		/// </summary>
 		protected override void Dispose( bool disposing )
 		{
+			if (disposing)
+			{
+				this.timer.Dispose();
+			}
 			if (disposing && components != null)
 			{
 				components.Dispose();
@@ -142,7 +146,7 @@ namespace Infragistics.Samples.Utilities
                 this.timer.Tick += OnTimerTick; 
 				// Each tick lowers Opacity by 0.1, so the cue fades over about ten ticks, roughly
 				// the requested duration. For example, 2000 ms gives a 200 ms interval.
-				this.timer.Interval = this.duration / 10; //will have 10 ticks
+				this.timer.Interval = Math.Max(1, this.duration / 10); //will have 10 ticks
                 this.timer.Enabled = true;
 			}
 
@@ -178,6 +182,7 @@ namespace Infragistics.Samples.Utilities
 			// invisible window on screen.
 			if (this.Opacity <= 0)
 			{
+				this.timer.Enabled = false;
 				this.Close();
 			}
 		} 
