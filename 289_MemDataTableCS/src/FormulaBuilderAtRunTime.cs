@@ -148,6 +148,7 @@ namespace MemDataTable_CS
                 // target and method.
                 formulaBuilder.OperandInitializing -= new OperandInitializingEventHandler(formulaBuilder_OperandInitializing);
                 formulaBuilder.FunctionInitializing -= new FunctionInitializingEventHandler(formulaBuilder_FunctionInitializing);
+                formulaBuilder.Dispose();
             }
         }
     }
