@@ -161,15 +161,15 @@ namespace GanttView
         void Form1Load(object sender, EventArgs e)
         {
             InitializeForm();
-            // Runs before CreateProject and CreateTasks, so the task fields are still null while
-            // the value changes made there raise their handlers. Any handler that touches a task
-            // during control setup would throw.
-            InitializeSampleControls();
 
             // CreateProject must run first, because it assigns ProjectKey and the CalendarInfo
             // that CreateTasks adds tasks to.
             this.CreateProject();
             this.CreateTasks();
+
+            // Runs after CreateProject and CreateTasks, so the calendar info and task fields are
+            // assigned when the value changes made there raise their handlers.
+            InitializeSampleControls();
         }
 
         private void chkResources_CheckedChanged(object sender, System.EventArgs e)
@@ -211,10 +211,9 @@ namespace GanttView
             }
             else
             {
-                // The off state assigns these two constraint values rather than clearing the
-                // constraint.
-                _budgetTask.Constraint= TaskConstraint.AsLateAsPossible;
-                _meetEngineer.Constraint = TaskConstraint.FinishNoEarlierThan;
+                // The off state returns both tasks to the default constraint.
+                _budgetTask.Constraint= TaskConstraint.AsSoonAsPossible;
+                _meetEngineer.Constraint = TaskConstraint.AsSoonAsPossible;
             }
         }
 
@@ -345,8 +344,9 @@ namespace GanttView
         private void cmbTaskDragOptions_SelectionChanged(object sender, EventArgs e)
         {
             UltraComboEditor cmb = (UltraComboEditor)sender;
-            // Same index-to-enum cast as the row selector style, applied to the drag actions list.
-            this.ultraGanttView1.TimelineSettings.AllowedDragActions = (BarDragActions)cmb.SelectedIndex;
+            // The selected item's bound enum value is applied to the drag actions.
+            if (cmb.Value is BarDragActions)
+                this.ultraGanttView1.TimelineSettings.AllowedDragActions = (BarDragActions)cmb.Value;
         }
 
         private void utbBarHeight_ValueChanged(object sender, EventArgs e)
