@@ -388,6 +388,8 @@ namespace Infragistics.Samples
                     object name = ((ShapefileRecord)item).Fields["CNTRY_NAME"]; 
                     this.MyCustomTooltip.SetText( name.ToString());
                     break;
+                default:
+                    return null;
             }
 
             // set size of myCustomTooltip so it fits contents
