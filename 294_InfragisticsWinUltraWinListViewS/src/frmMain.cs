@@ -240,6 +240,11 @@ namespace Infragistics.Win.UltraWinListView.Samples
 				// so disposal never sees null.
 				this.FileSystemSupport.OnDispose();
 				this.IconManager.Dispose();
+
+				if (components != null)
+				{
+					components.Dispose();
+				}
 			}
 
 			base.Dispose(disposing);
@@ -1401,7 +1406,7 @@ namespace Infragistics.Win.UltraWinListView.Samples
                     e.Cancel = true;                    
                 }
 
-                if (directory != null || file != null)
+                if (!renameExists && (directory != null || file != null))
                 {
                     e.ApplyChanges = this.FileSystemSupport.RenameFileSystemObject(e.Item, e.Editor.CurrentEditText);
                 }
