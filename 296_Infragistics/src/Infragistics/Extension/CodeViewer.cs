@@ -92,6 +92,8 @@ namespace Infragistics.Extension
             Microsoft.Win32.RegistryKey crDataKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(CodeViewer.SamplesLocationRegistryKey);
             // Reads the key's default (unnamed) value.
             string available_samples_dir = crDataKey != null ? crDataKey.GetValue(null) as string : null;
+            if (crDataKey != null)
+                crDataKey.Close();
             if (string.IsNullOrEmpty(available_samples_dir) || !Directory.Exists(available_samples_dir))
             {
                 // Walks up from the executable's path to the nearest folder whose name is exactly
