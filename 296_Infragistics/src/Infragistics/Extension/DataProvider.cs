@@ -250,16 +250,15 @@ namespace Infragistics.Extension
         {
             DataTable dt = new DataTable();            
             List<List<string>> allLines = GetCsvFileStrings(fileName);
-            // The first line supplies the column names and is also added as a data row, so the
-            // table's first row repeats the header. A line with more fields than the header makes
-            // the ItemArray assignment throw.
+            // The first line supplies the column names and is not added as a data row. A line
+            // with more fields than the header makes the ItemArray assignment throw.
             if (allLines.Count > 0)
             {
                 foreach (var column in allLines[0])
                 {
                     dt.Columns.Add(column);
                 }
-                foreach (var line in allLines)
+                foreach (var line in allLines.Skip(1))
                 {
                     var dr = dt.Rows.Add();
                     var items = line.ToArray();
@@ -282,10 +281,9 @@ namespace Infragistics.Extension
         }
 
         /// <summary>
-        /// The args are reset before the worker starts. The worker body replaces them with the
-        /// loaded data, which hides any exception recorded by GetCsvFileStrings. The completed
-        /// event then raises the stored args, so overlapping calls on one instance share that
-        /// field.
+        /// The args are reset before the worker starts. The worker body passes its own args to
+        /// the completed event: the exception recorded by GetCsvFileStrings during its run, or
+        /// else the loaded data.
         /// </summary>
         public void GetCsvFileDataAsync(string fileName)
         {
@@ -308,13 +306,15 @@ namespace Infragistics.Extension
         private void OnBackgroundGetCsvFileData(object sender, DoWorkEventArgs e)
         {
             string path = e.Argument as string;
+            LoadDataEventArgs previous = GetCsvFileDataEventArgs;
             CsvData data = GetCsvFileData(path);
-            GetCsvFileDataEventArgs = new LoadDataEventArgs((object)data);
+            LoadDataEventArgs current = GetCsvFileDataEventArgs;
+            e.Result = ReferenceEquals(previous, current) ? new LoadDataEventArgs((object)data) : current;
         }
 
         private void OnBackgroundGetCsvFileDataCompleted(object sender, RunWorkerCompletedEventArgs e)
         {
-            OnGetCsvDataCompleted(GetCsvFileDataEventArgs);
+            OnGetCsvDataCompleted(e.Result as LoadDataEventArgs);
         }
         #endregion //Csv
     }
