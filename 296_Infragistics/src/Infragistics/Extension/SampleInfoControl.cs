@@ -303,7 +303,7 @@ namespace Infragistics.Extension
                     }
 
                     codeViewer.webBrowser.DocumentText = code;
-                    codeViewer.webBrowser.Tag = codeType.ToString();
+                    codeViewer.Tag = codeType.ToString();
                 }
 
                 // The line count is set only when there is code. An empty viewer keeps its default
