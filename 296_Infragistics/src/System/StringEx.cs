@@ -1,4 +1,5 @@
 using System.Collections.Generic;
+using System.Globalization;
 using System.Linq;
 
 namespace System
@@ -41,13 +42,13 @@ namespace System
         }
 
         /// <summary>
-        /// Returns defaultValue for null or unparsable text. Parsing uses the current culture.
+        /// Returns defaultValue for null or unparsable text. Parsing uses the invariant culture.
         /// </summary>
         public static double GetDouble(this string current, double defaultValue = 0)
         {
             double result;
 
-            if (!double.TryParse(current, out result))
+            if (!double.TryParse(current, NumberStyles.Float | NumberStyles.AllowThousands, CultureInfo.InvariantCulture, out result))
                 return defaultValue;
 
             return result;
