@@ -69,6 +69,7 @@ namespace Infragistics.Guidance.WinForms.FeatureBrowser
 
                         if (!Directory.Exists(_applicationDataFolder))
                         {
+                            _applicationDataFolder = null;
                             throw new DirectoryNotFoundException(Resources.ErrorMsg_DataDirDoesNotExist);
                         }
                     }
