@@ -362,21 +362,48 @@ namespace Infragistics.Guidance.WinForms.FeatureBrowser.UI
          System.Threading.ThreadPool.QueueUserWorkItem(delegate
                                                        {
                                                           // Polls every 100 ms until the node reports itself
-                                                          // in view. BringIntoView is marshalled to the tree's
-                                                          // UI thread with BeginInvoke, since this loop runs
-                                                          // on a thread pool thread.
-                                                          while (!node.IsInView)
+                                                          // in view, is no longer active, or its tree is gone;
+                                                          // a hidden tree is polled until it shows. The node is
+                                                          // read and BringIntoView is called on the tree's UI
+                                                          // thread, since this loop runs on a thread pool thread.
+                                                          while (this.BringNodeIntoView(node))
                                                           {
-                                                             node.Control.BeginInvoke((MethodInvoker)delegate
-                                                             {
-                                                                node.BringIntoView();
-                                                             }
-                                                             );
-
                                                              System.Threading.Thread.Sleep(100);
                                                           }
                                                        }
                                              );
+      }
+
+      private bool BringNodeIntoView(UltraTreeNode node)
+      {
+         UltraTree tree = node.Control;
+         bool pending = false;
+         if (null == tree || tree.IsDisposed || !tree.IsHandleCreated)
+         {
+            return false;
+         }
+
+         try
+         {
+            tree.Invoke((MethodInvoker)delegate
+            {
+               if (!tree.IsDisposed && tree.ActiveNode == node && !node.IsInView)
+               {
+                  node.BringIntoView();
+                  pending = !node.IsInView;
+               }
+            });
+         }
+         catch (ObjectDisposedException)
+         {
+            return false;
+         }
+         catch (InvalidOperationException)
+         {
+            return false;
+         }
+
+         return pending;
       }
 
       #region Properties
