@@ -509,7 +509,8 @@ namespace Infragistics.Diagnostics
 
 			try
 			{
-				return request.GetResponse().ResponseUri.AbsoluteUri;
+				using ( System.Net.WebResponse response = request.GetResponse() )
+					return response.ResponseUri.AbsoluteUri;
 			}
 			catch ( Exception )
 			{
@@ -592,10 +593,10 @@ namespace Infragistics.Diagnostics
 					try
 					{
 						string webServiceURL = GetDiagnosticsWebServiceURL();
-						// This returns false at once, before the clipboard and message steps
-						// below.
+						// An empty address counts as a failure, so the clipboard and message steps
+						// below still run.
 						if (webServiceURL == string.Empty)
-							return false;
+							throw new InvalidOperationException();
 
 						IssueReporter reporter = new IssueReporter();
 						// This replaces the default Url set in the IssueReporter constructor with
@@ -699,7 +700,9 @@ namespace Infragistics.Diagnostics
 
 				if ( ( email != null && email != string.Empty )
 					|| ( companyName != null && companyName != string.Empty )
-					|| ( additionalInfo != null && additionalInfo != string.Empty ) )
+					|| ( additionalInfo != null && additionalInfo != string.Empty )
+					|| ( userName != null && userName != string.Empty )
+					|| ( productKey != null && productKey != string.Empty ) )
 				{
 					writer.WriteStartElement( "UserInfo" );
 
