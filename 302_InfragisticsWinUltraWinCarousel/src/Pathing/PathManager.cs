@@ -395,6 +395,7 @@ namespace Infragistics.Win.UltraWinCarousel.Pathing
 			// the translation is applied after the scaling, shifting the result by the margin.
 			transformMatrix.Scale(newSize.Width / (float)DefaultPathControlSize, newSize.Height / (float)DefaultPathControlSize);
 			this.path.Transform(transformMatrix);
+			transformMatrix.Dispose();
 
 			this.DirtyPathCache();
 		} 
