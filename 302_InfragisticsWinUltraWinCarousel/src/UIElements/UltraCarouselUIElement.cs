@@ -112,6 +112,9 @@ namespace Infragistics.Win.UltraWinCarousel.UIElements
 					childElement.DrawElement(ref drawParams);
 				}
 			}
+
+			if (imageAttributes != null)
+				imageAttributes.Dispose();
 		}
 
 		/// <summary>
