@@ -333,7 +333,7 @@ namespace Infragistics.UltraChart.Core.Axis
 		public override void IntervalFit(double totalWidth, double itemWidth)
 		{
 			// This goes through the setter, so the result is capped at the window range.
-			WindowInterval = (double)TotalRange * itemWidth / totalWidth;
+			WindowInterval = (double)WindowRange * itemWidth / totalWidth;
 		} // IntervalFit
 
 		#endregion axis_control_interval
