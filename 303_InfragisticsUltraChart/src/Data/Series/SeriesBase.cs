@@ -37,6 +37,11 @@ namespace Infragistics.UltraChart.Data.Series
 		/// </summary>
 		private ArrayList ListChangedDelegates = new ArrayList();
 
+		/// <summary>
+		/// The view the handlers in ListChangedDelegates were attached to.
+		/// </summary>
+		private DataView ListChangedView;
+
 		private PaintElementCollection _Palette;
 
 		#endregion Declarations
@@ -274,6 +279,7 @@ namespace Infragistics.UltraChart.Data.Series
 					// Recorded only when it was actually attached, so the list mirrors what the
 					// view holds.
 					ListChangedDelegates.Add( value );
+					ListChangedView = view;
 				}
 			}
 			remove
@@ -290,9 +296,9 @@ namespace Infragistics.UltraChart.Data.Series
 
 		internal void ClearListChangedEventHandlers( )
 		{
-			// If the source is no longer a DataTable, handlers are not detached from any view but
-			// the list is still emptied.
-			DataView view = GetSourceDataView();
+			// Handlers are detached from the view they were attached to, even if the source has
+			// changed since.
+			DataView view = ListChangedView;
 
 			if ( null != view )
 			{
@@ -303,6 +309,7 @@ namespace Infragistics.UltraChart.Data.Series
 			}
 
 			ListChangedDelegates.Clear( );
+			ListChangedView = null;
 		}
 
 		private void BindingListChanged( object sender, ListChangedEventArgs e )
