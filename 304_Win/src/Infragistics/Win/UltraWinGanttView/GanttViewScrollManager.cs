@@ -385,7 +385,7 @@ namespace Infragistics.Win.UltraWinGanttView
 				// In that case we can just make it the first row by calculating the scrollbar
 				// value.
 				// 
-				return Math.Min(this.largestValidVerticalScrollPos, taskIdx);
+				return this.largestValidVerticalScrollPos < 0 ? taskIdx : Math.Min(this.largestValidVerticalScrollPos, taskIdx);
 			}
 
 			// If the task is currently visible, then return current scrollbar value.
@@ -399,7 +399,7 @@ namespace Infragistics.Win.UltraWinGanttView
 				// Finds the last fully visible row when scrolling starts at sbValue. If the total
 				// height hits the area height exactly, row i still fits completely; if it goes
 				// past, row i is only partly shown, so i - 1 is used.
-				for (int i = sbValue, n = rowHeights.Count; i < n - 1; i++)
+				for (int i = sbValue, n = rowHeights.Count; i < n; i++)
 				{
 					int rowHeight = rowHeights[i];
 					int nextHeightSoFar = heightSoFar + rowHeight;
