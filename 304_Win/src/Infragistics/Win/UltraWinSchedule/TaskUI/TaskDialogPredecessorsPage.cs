@@ -148,7 +148,8 @@ namespace Infragistics.Win.UltraWinSchedule.TaskUI
                 
                         // Add the new dependency to the task's predecessor collection if not already present
                         // (this helps us to perform client-side dependency checking)
-                        if ( !( this.CurrentTask.Dependencies.Contains( taskWithID ) ) )
+                        bool addedForCheck = !( this.CurrentTask.Dependencies.Contains( taskWithID ) );
+                        if ( addedForCheck )
                             this.CurrentTask.Dependencies.Add( taskWithID, TaskDependencyType.FinishToStart );
 
                         row.Cells[ "Task Name" ].Value = taskWithID.Name;
@@ -156,7 +157,7 @@ namespace Infragistics.Win.UltraWinSchedule.TaskUI
 
                         // We need to remove the dependency we just added (we'll add it back later)
                         // (we cannot simply wait until the operation is valid, since it might be a dependency conflict instead of a dependency)
-                        if ( this.CurrentTask.Dependencies.Contains( taskWithID ) )
+                        if ( addedForCheck && this.CurrentTask.Dependencies.Contains( taskWithID ) )
                             this.CurrentTask.Dependencies.Remove( taskWithID );
                     }
                     catch( Exception exception )
@@ -198,7 +199,8 @@ namespace Infragistics.Win.UltraWinSchedule.TaskUI
 
                         // Add the new dependency to the task's predecessor collection if not already present
                         // (this helps us to perform client-side dependency checking)
-                        if ( !( this.CurrentTask.Dependencies.Contains( taskWithName ) ) )
+                        bool addedForCheck = !( this.CurrentTask.Dependencies.Contains( taskWithName ) );
+                        if ( addedForCheck )
                             this.CurrentTask.Dependencies.Add( taskWithName, TaskDependencyType.FinishToStart );                        
 
                         row.Cells[ "Row Number" ].Value = taskWithName.RowNumber;
@@ -209,7 +211,7 @@ namespace Infragistics.Win.UltraWinSchedule.TaskUI
 
                         // We need to remove the dependency we just added (we'll add it back later)
                         // (we cannot simply wait until the operation is valid, since it might be a dependency conflict instead of a dependency)
-                        if ( this.CurrentTask.Dependencies.Contains( taskWithName ) )
+                        if ( addedForCheck && this.CurrentTask.Dependencies.Contains( taskWithName ) )
                             this.CurrentTask.Dependencies.Remove( taskWithName );
                     }
                     catch( Exception exception )
@@ -606,9 +608,6 @@ namespace Infragistics.Win.UltraWinSchedule.TaskUI
 
             exception = null;
 
-            // Clear the initial dependencies for the current task
-            // (we just stored a copy in case we need to revert changes due to exceptions)
-            this.CurrentTask.Dependencies.Clear();
             // The last edited cell may hold a value the grid never committed through
             // BeforeCellDeactivate, so it is checked here before any Add can throw.
             if ( this.mostRecentlyEditedCell != null )
@@ -678,6 +677,10 @@ namespace Infragistics.Win.UltraWinSchedule.TaskUI
                     row2.Delete( false );
             }
             
+            // Clear the initial dependencies for the current task
+            // (we just stored a copy in case we need to revert changes due to exceptions)
+            this.CurrentTask.Dependencies.Clear();
+
             // Go through each row and add the dependency to the current task's dependency list
             try
             {
