@@ -760,7 +760,10 @@ namespace Infragistics.Win.UltraWinGrid.DocumentExport
 					result = this.GetSolidBrush( gradientBrushInfo.Color1 );
 					break;
 			}
-			result.Seal( );
+			if ( result != null )
+			{
+				result.Seal( );
+			}
 			return result;
 		}
 
