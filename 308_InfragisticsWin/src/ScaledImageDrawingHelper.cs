@@ -176,11 +176,11 @@ namespace Infragistics.Win
 			int crossX = remainingWidth / 2 + remainingWidth % 2;
 			int crossY = remainingHeight / 2 + remainingHeight % 2;
 
-			// X is built from the Y offset and Y from the X offset. The result only lands on the
-			// true centre when the cross is square, which happens when imageSize is square.
+			// X is built from the X offset and Y from the Y offset, so the result lands on the
+			// centre of the cross.
 			Point crossCenter = new Point(
-				crossX + crossYCenterOffset,
-				crossY + crossXCenterOffset);
+				crossX + crossXCenterOffset,
+				crossY + crossYCenterOffset);
 
 			int cross_W = crossX + crossWidth - 1;
 			int cross_H = crossY + crossHeight - 1;
@@ -311,9 +311,8 @@ namespace Infragistics.Win
 			float p4_y_percent = .25f;
 
             int p4_x = (int)System.Math.Round(p4_x_percent * imageWidth);
-            // The vertical distance is taken from the image width, not the height. This only
-            // matches the intended height when the image is square.
-            int p4_y = imageBottom - (int)System.Math.Round(p4_y_percent * imageWidth);
+            // The vertical distance is taken from the image height.
+            int p4_y = imageBottom - (int)System.Math.Round(p4_y_percent * imageHeight);
 
 			Point p4 = new Point(p4_x, p4_y);
 
