@@ -29,6 +29,10 @@ namespace Infragistics.Win.UltraWinGrid
         /// The cached in-operand-object
         /// </summary>
         InOperand cachedInOperand;
+        /// <summary>
+        /// The column's data type when the cache was built
+        /// </summary>
+        System.Type dataType;
 
         /// <summary>
         /// Initializes a new <see cref="InOperatorCache"/>
@@ -39,8 +43,9 @@ namespace Infragistics.Win.UltraWinGrid
         /// <param name="isCaseInsensitive">Indicates whether the filter is case insensitive</param>
         public InOperatorCache(FilterCondition filterCondition, object lastValue, System.Collections.IEnumerable items, bool isCaseInsensitive)
         {
-            // The stored condition is used only to reach its column's data type in IsValid.
+            // The column's data type is captured here so that IsValid compares against the type the cache was built for.
             this.filterCondition = filterCondition;
+            this.dataType = filterCondition.Column.DataType;
             this.lastValue = lastValue;
             this.items = items;
             this.isCaseInsensitive = isCaseInsensitive;
@@ -71,9 +76,9 @@ namespace Infragistics.Win.UltraWinGrid
         /// </summary>
         private System.Type DataType
         {
-            // The data type is read from the column each time rather than stored, so changing the
-            // column's data type after construction makes IsValid return false for the old type.
-            get { return this.filterCondition.Column.DataType; }
+            // The data type is stored at construction, so changing the column's data type
+            // afterwards makes IsValid return false for the new type.
+            get { return this.dataType; }
         }
 
         /// <summary>
