@@ -1617,7 +1617,7 @@ namespace Infragistics.Win.UltraWinGrid.WordWriter
                     {
                         UltraGridColumn column = documentHeaderInfo.Column;
                             
-                        switch (documentHeaderInfo.DocumentHeaderInfoType)
+                        switch (documentHeaderInfoType)
                         {
                             case GridExportCache.DocumentHeaderInfoType.Summary:
                             {                                
@@ -2727,8 +2727,18 @@ namespace Infragistics.Win.UltraWinGrid.WordWriter
         public void Export( UltraGrid grid, string fileName )
         {
             // The writer created here belongs to the exporter, which closes and disposes it when
-            // the export ends.
-            this.Export(grid, WordDocumentWriter.Create(fileName), true);
+            // the export ends. If the export does not take this writer, it is disposed here.
+            WordDocumentWriter writer = WordDocumentWriter.Create(fileName);
+            try
+            {
+                this.Export(grid, writer, true);
+            }
+            catch
+            {
+                if (this.wordDocumentWriter != writer)
+                    writer.Dispose();
+                throw;
+            }
         }
 
         /// <summary>
@@ -2780,9 +2790,19 @@ namespace Infragistics.Win.UltraWinGrid.WordWriter
         /// <seealso cref="Export( UltraGrid, string )"/>
         public void ExportAsync( UltraGrid grid, string fileName )
         {
-            // A writer is created before the export-in-progress check. If that check throws, this
-            // writer is not closed here.
-            this.ExportHelper(grid, WordDocumentWriter.Create(fileName), true, true );
+            // A writer is created before the export-in-progress check. If the export does not take
+            // this writer, it is disposed here.
+            WordDocumentWriter writer = WordDocumentWriter.Create(fileName);
+            try
+            {
+                this.ExportHelper(grid, writer, true, true );
+            }
+            catch
+            {
+                if (this.wordDocumentWriter != writer)
+                    writer.Dispose();
+                throw;
+            }
         }
 
         /// <summary>
