@@ -233,9 +233,8 @@ namespace Infragistics.Win.UltraWinListView
                 if (val != SubItemTipStyle.Default)
                     return val;
 
-                // This reads the control without a null check, so a sub-item column with an
-                // explicit Default style needs a control here.
-                SubItemTipStyle valCtrl = subColumn.Control.ViewSettingsDetails.SubItemTipStyle;
+                // Without a control, the control level is treated as Default.
+                SubItemTipStyle valCtrl = subColumn.Control != null ? subColumn.Control.ViewSettingsDetails.SubItemTipStyle : SubItemTipStyle.Default;
                 // Default at both levels resolves to ColumnUltimateDefaults.SubItemTipStyle
                 // (ShowIfNeeded).
                 if (valCtrl == SubItemTipStyle.Default)
