@@ -398,7 +398,7 @@ namespace Infragistics.Win.UltraWinListView
 
 				int columnCount = itemsPositionedFromLeftToRight 
 					? this.ItemsPerLogicalRow 
-					: this.listView.VisibleItems.Count / this.ItemsPerLogicalRow;
+					: items.Count / this.ItemsPerLogicalRow;
 				int itemIndex = showGroups ? this.item.VisibleIndexInGroup : this.item.VisibleIndex;
 				int index = itemsPositionedFromLeftToRight 
 					? itemIndex % this.ItemsPerLogicalRow
@@ -461,7 +461,7 @@ namespace Infragistics.Win.UltraWinListView
 				// The bound is checked before indexing, so the search never reads past either end
 				// of the list.
 				if ( ( backwards && index < end ) || ( ! backwards && index > end ) )
-					break;
+					return null;
 
 				temp = items[ index ];
 			} while ( ! settings.IsEnabled( temp ) );
