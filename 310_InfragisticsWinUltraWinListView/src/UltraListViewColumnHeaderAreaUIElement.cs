@@ -77,6 +77,7 @@ namespace Infragistics.Win.UltraWinListView
             Rectangle rcColumnHeader = headerAreaRect;
 
             Point scrollPos = listView.ScrollManager.ScrollPosition;
+            rcColumnHeader.X -= scrollPos.X;
 
             Rectangle rcClient = this.ControlElement.RectInsideBorders;
 
