@@ -554,7 +554,7 @@ namespace Infragistics.Win.UltraWinLiveTileView
 		/// <param name="info">Serialization info</param>
 		/// <param name="context">Streaming context</param>
 		protected MultiResolutionPropertySet(SerializationInfo info, StreamingContext context)
-			: this(info, context, null)
+			: this(info, context, new T[Enum.GetValues(typeof(ResolutionScale)).Length])
 		{
 		}
 
@@ -1186,6 +1186,12 @@ namespace Infragistics.Win.UltraWinLiveTileView
 						}
 						break;
 				}
+			}
+
+			if (null == this.values && null != this.defaultValues)
+			{
+				this.values = new T[this.defaultValues.Length];
+				Array.Copy(this.defaultValues, this.values, this.defaultValues.Length);
 			}
 		}
 
