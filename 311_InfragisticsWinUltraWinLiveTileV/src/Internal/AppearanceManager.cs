@@ -1212,7 +1212,7 @@ namespace Infragistics.Win.UltraWinLiveTileView.Internal
 				Color currentColor = this.control.SelectionCheckmarkColor;
 				Color defaultColor = Color.Empty;
 				if ( null != componentRole )
-					componentRole.GetProperty( "SelectionCheckmarkColor" );
+					defaultColor = (object)componentRole.GetProperty( "SelectionCheckmarkColor" ) as Color? ?? Color.Empty;
 
 				selectionCheckmarkColorObj = StyleUtils.CachePropertyValue( this.control, StyleUtils.CachedProperty.SelectionCheckmarkColor, currentColor, defaultColor, Color.Empty );
 			}
@@ -1301,7 +1301,7 @@ namespace Infragistics.Win.UltraWinLiveTileView.Internal
 			internal static readonly Color GroupBorderColorActive = TileBorderColorActive;
 			internal static readonly Color GroupBorderColorSelected = TileBorderColorSelected;
 			internal static readonly Color GroupBackColorHotTracking = GroupBorderColorHotTracking;
-			internal static readonly Color GroupForeColor = SystemColors.Window;
+			internal static readonly Color GroupForeColor = systemSetting ? SystemColors.WindowText : SystemColors.Window;
  
 			#endregion // Constants
 		}
