@@ -163,9 +163,9 @@ namespace Infragistics.Win.UltraWinLiveTileView.Internal
 				}
 				if (groupBounds.Contains(scrollCorrectedPos))
 				{
-					// GroupSpaceFromPoint applies the scroll again, so the space test is made
-					// against an already scroll-corrected point.
-					if (excludeSpaces && GroupSpaceFromPoint(scrollCorrectedPos))
+					// GroupSpaceFromPoint applies the scroll itself, so the space test is made
+					// against the client point.
+					if (excludeSpaces && GroupSpaceFromPoint(clientPos))
 					{
 						return null;
 					}
@@ -578,6 +578,12 @@ namespace Infragistics.Win.UltraWinLiveTileView.Internal
 			}
 			this.groupBounds = newGroups;
 			this.tileBounds = newTiles;
+			for (int i = 0; i < this.groupSpaces.Count; i++)
+			{
+				Rectangle rect = this.groupSpaces[i].Item2;
+				rect.Offset(0, offset);
+				this.groupSpaces[i] = new Tuple<int, Rectangle>(this.groupSpaces[i].Item1, rect);
+			}
 		}
 	}
 }
