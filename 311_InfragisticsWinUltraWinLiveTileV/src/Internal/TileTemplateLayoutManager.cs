@@ -2308,7 +2308,7 @@ namespace Infragistics.Win.UltraWinLiveTileView.Internal
             
             // 
             // Text
-            location = new Point(locationY, paddingLarge);
+            location = new Point(paddingLarge, locationY);
             LiveTileContentTextElement contentTextElement = new LiveTileContentTextElement(content.TextHeading);
 
             size = contentTextElement.GetDefaultSize(metrics, resolutionScale, constrainingWidth);
@@ -2390,7 +2390,7 @@ namespace Infragistics.Win.UltraWinLiveTileView.Internal
             int textWidthConstrain = width - paddingLarge * 2;
             int topOffset = metrics.Internal.FontServer.GetTopOffset(resolutionScale, TileTemplateTextSize.Heading);
             int textTopLocationY = paddingLarge - topOffset;
-            location = new Point(textTopLocationY, paddingLarge);
+            location = new Point(paddingLarge, textTopLocationY);
 
             LiveTileContentTextElement textElement = TileTemplateLayoutManager.CreateMultilineTextElement(
                 resolutionScale,
@@ -2470,8 +2470,8 @@ namespace Infragistics.Win.UltraWinLiveTileView.Internal
 
             // The sub-block is placed directly under the block text element, using the block's
             // measured height.
-            location = textElement.Bounds.Location;
-            location.Offset(0, textElement.Bounds.Height);
+            location = textElement != null ? textElement.Bounds.Location : new Point(width - widthConstrainEx - paddingSmall, height);
+            location.Offset(0, textElement != null ? textElement.Bounds.Height : 0);
 
             size = textElementSub.GetDefaultSize(metrics, resolutionScale, textWidthConstrain);
 
@@ -2922,17 +2922,16 @@ namespace Infragistics.Win.UltraWinLiveTileView.Internal
             elements.Add(textElement);
 
             // The overlay text is built bottom-up. Field 3 sits just above the logo area, then
-            // fields 2 and 1 are each stacked one line-height higher. The step uses the height of
-            // the element just placed, not of the one being placed.
+            // fields 2 and 1 are each stacked directly above the element below them. The step
+            // uses the height of the element being placed.
             for (int index = 2; index > 0; index--)
             {
-                location.Y -= size.Height;
-
                 textItem = content.GetTextField(index);
 
                 textElement = new LiveTileContentTextElement(textItem.Text, textItem.MaxLines, textItem.TextSize);
 
                 size = textElement.GetDefaultSize(metrics, resolutionScale, textWidthConstraint);
+                location.Y -= size.Height;
                 textElement.Bounds = new Rectangle(location, size);
             
                 elements.Add(textElement);
@@ -3442,14 +3441,14 @@ namespace Infragistics.Win.UltraWinLiveTileView.Internal
                 location.X = imageElement.Bounds.Right + paddingSmall;
 
                 textWidthConstrain = width - (location.X + paddingLarge);
-                // Every row renders TextHeading1's text, not the text field at index.
+                // Every row renders the text field at index as its heading.
                 LiveTileContentTextElement headingText = TileTemplateLayoutManager.CreateMultilineTextElement(
                     resolutionScale,
                     metrics,
                     textWidthConstrain,
-                    content.TextHeading1.Text,
+                    content.GetTextField(index).Text,
                     TileTemplateTextSize.Heading,
-                    content.TextHeading1.MaxLines,
+                    content.GetTextField(index).MaxLines,
                     location
                     );
 
@@ -3533,7 +3532,7 @@ namespace Infragistics.Win.UltraWinLiveTileView.Internal
                 imageElement.Image = content.GetImageField(index / 2);
                 
                 // Right Align
-                location.X = location.X - imageElement.Bounds.Size.Width;
+                location.X = location.X - imageElement.Size.Width;
                 imageElement.Bounds = new Rectangle(location, imageElement.Size);
 
                 elements.Add(imageElement);
@@ -3548,9 +3547,9 @@ namespace Infragistics.Win.UltraWinLiveTileView.Internal
                     resolutionScale,
                     metrics,
                     textWidthConstrain,
-                    content.TextHeading1.Text,
+                    content.GetTextField(index).Text,
                     TileTemplateTextSize.Heading,
-                    content.TextHeading1.MaxLines,
+                    content.GetTextField(index).MaxLines,
                     location
                     );
 
