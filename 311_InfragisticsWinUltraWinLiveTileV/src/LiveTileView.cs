@@ -440,9 +440,9 @@ namespace Infragistics.Win.UltraWinLiveTileView
 
             var frame = frames.GetFrame( index );
             var interval = frame != null ? frame.Interval : System.TimeSpan.Zero;
-            // A missing frame still reports Fade, while an empty collection returns early with
-            // None and a zero interval.
-            animation = frame != null ? frame.Animation : TileFrameAnimation.Fade;
+            // A missing frame reports None with a zero interval, as does a null collection,
+            // which returns early.
+            animation = frame != null ? frame.Animation : TileFrameAnimation.None;
 
             // Store it after even if it has not changed since the index could have been 
             // auto corrected in CurrentFrameIndex along with updating the cache index there.
