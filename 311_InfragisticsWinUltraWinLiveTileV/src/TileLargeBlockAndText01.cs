@@ -86,8 +86,8 @@ namespace Infragistics.Win.UltraWinLiveTileView
 					return new LiveTileTemplateText( String.Format( "TextBody{0}", index ), TileTemplateTextSize.Normal, false, 1 );
 				
 				case 7:
-					// The block field's identifier is passed as "0".
-					return new LiveTileTemplateText( "0", TileTemplateTextSize.Block, false, 1 );
+					// The block field's identifier is passed as "TextBlock".
+					return new LiveTileTemplateText( "TextBlock", TileTemplateTextSize.Block, false, 1 );
 				
 				case 8:
 					// The sub-block is the only field here created with the flag set to true.
@@ -203,7 +203,7 @@ namespace Infragistics.Win.UltraWinLiveTileView
 		[DesignerSerializationVisibility( DesignerSerializationVisibility.Content )]
 		public LiveTileTemplateText TextBlock
 		{
-			// Index 7 is the block field; its identifier is "0", not the property name.
+			// Index 7 is the block field; its identifier is the property name.
 			get { return this.GetTextField(7); }
 		}
 		/// <summary>
