@@ -95,8 +95,8 @@ namespace Infragistics.Win.UltraWinLiveTileView
 			switch ( index )
 			{
 				case 0:
-					// The block field's identifier is passed as "0".
-					return new LiveTileTemplateText( "0", TileTemplateTextSize.Block, false, 1 );
+					// The block field's identifier is "TextBlock".
+					return new LiveTileTemplateText( "TextBlock", TileTemplateTextSize.Block, false, 1 );
 					
 				case 1:
 				case 2:			
