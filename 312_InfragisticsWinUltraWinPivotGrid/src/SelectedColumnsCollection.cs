@@ -587,7 +587,7 @@ namespace Infragistics.Win.UltraWinPivotGrid
                 if (!clone.ContainsKey(key))
                 {
                     clone.Add(key, rowColPair,
-                        clearExisting,
+                        clearExisting: false,
                         updateSortedList: false);
                 }
             }
