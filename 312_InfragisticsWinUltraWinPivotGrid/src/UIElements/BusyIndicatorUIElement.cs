@@ -66,6 +66,8 @@ namespace Infragistics.Win.UltraWinPivotGrid.UIElements
 				if ( this.Angle >= 360 )
 					this.Angle = 0;
 			}
+
+			this.Invalidate();
 		} 
 
 		#endregion Methods
