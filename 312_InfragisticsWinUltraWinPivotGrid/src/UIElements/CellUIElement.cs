@@ -379,7 +379,7 @@ namespace Infragistics.Win.UltraWinPivotGrid.UIElements
 			{
 				// if its the pivot grid cell itself that matches then we have a winner
 				//
-				if ( object.ReferenceEquals( value, otherCell ) )
+				if ( object.ReferenceEquals( this.GetCell( false ), otherCell ) )
 					return true;
 			}
 
