@@ -413,7 +413,7 @@ namespace Infragistics.Win.UltraWinPivotGrid.UIElements
 
 		void HorizontalResizerUIElement.IHorizontalResizer.OnResizeComplete( int width )
 		{
-			this.SetColumnWidth( width, UIAction.MouseClick );
+			this.SetColumnWidth( width, UIAction.MouseDrag );
 		}
 
 		bool HorizontalResizerUIElement.IHorizontalResizer.CanResize
