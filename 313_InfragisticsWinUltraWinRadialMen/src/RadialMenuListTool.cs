@@ -139,7 +139,11 @@ namespace Infragistics.Win.UltraWinRadialMenu
                 // the first read valueList is never null unless reset. ShouldSerializeValueList
                 // then returns true.
                 if ( null == this.valueList )
+                {
                     this.valueList = this.InternalValueList;
+                    this.valueList.SubObjectPropChanged -= this.SubObjectPropChangeHandler;
+                    this.valueList.SubObjectPropChanged += this.SubObjectPropChangeHandler;
+                }
 
                 return this.valueList;
             }
@@ -307,6 +311,9 @@ namespace Infragistics.Win.UltraWinRadialMenu
 		public override void Dispose( )
 		{
             // Only the internal list is disposed; an assigned list belongs to the caller.
+            if ( null != this.valueList )
+                this.valueList.SubObjectPropChanged -= this.SubObjectPropChangeHandler;
+
             if ( null != this.internalValueList )
             {
                 this.internalValueList.Dispose( );
