@@ -608,11 +608,10 @@ namespace Infragistics.Win.UltraWinRadialMenu.Shared
             {
                 get
                 {
-                    // This uses one wedge's sweep and ignores the span. For a span greater than 1,
-                    // the end angle inside margins falls short of the span's full extent.
+                    // This uses the sweep of the whole span, less the spacing between wedges.
                     if (this.sweepInsideMarginsInDegrees == null)
                         this.sweepInsideMarginsInDegrees =
-                            this.menuMetrics.SweepofSingleWedgeInDegrees - this.menuMetrics.WedgeSpacingInDegrees;
+                            this.SweepInDegrees - this.menuMetrics.WedgeSpacingInDegrees;
 
                     return this.sweepInsideMarginsInDegrees.Value;
                 }
