@@ -1065,7 +1065,7 @@ namespace Infragistics.Controls.Grids.Core
                         // The chart control's back color is derived from the chart fill brush.
                         // Only the color of a solid fill is used; any other fill counts as
                         // Transparent here.
-                        this._chartControl.BackColor = color.A != 0 ? Color.Transparent : color;
+                        this._chartControl.BackColor = color.A == 0 ? Color.Transparent : color;
 
                         // Layout is forced across the whole control tree before painting.
                         // _skipInvalidate keeps the Layout events this raises from invalidating
@@ -1086,6 +1086,8 @@ namespace Infragistics.Controls.Grids.Core
                             // control or its children, DirtyImage replaces the marker with null.
                             // So the marker still being there afterwards means nothing changed
                             // while painting, and the new image can be kept.
+                            if (result != null && result != NullImage)
+                                result.Dispose();
                             this._chartImage = NullImage;
                             // Invalidation is suppressed only on the first attempt. If the second
                             // attempt is also interrupted, DirtyImage can invalidate the element
@@ -1609,7 +1611,7 @@ namespace Infragistics.Controls.Grids.Core
                 // A chart is shown only when the chart adapter supports it; shape groups are never
                 // rendered as one element.
                 if (shape.IsChart)
-                    return this.Pane.Owner.SpreadsheetOwnerState.ChartAdapter.IsSupported((Infragistics.Documents.Excel.WorksheetChart)shape.Shape);
+                    return this.Pane.Owner.SpreadsheetOwnerState.ChartAdapter != null && this.Pane.Owner.SpreadsheetOwnerState.ChartAdapter.IsSupported((Infragistics.Documents.Excel.WorksheetChart)shape.Shape);
 
                 if (shape.Shape is Infragistics.Documents.Excel.WorksheetShapeGroup)
                     return false;
