@@ -60,6 +60,7 @@ namespace Infragistics.Win.UltraWinSpreadsheet.Dialogs
             this.sortConditionWrapper.PropertyChanged += sortConditionWrapper_PropertyChanged;
 
             PopulateInitialValues(sortConditionWrapper);
+            VerifySortCriteriaUI();
             VerifySortByLabel();
         }
 
