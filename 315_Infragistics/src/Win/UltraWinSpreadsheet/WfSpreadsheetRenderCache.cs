@@ -27,7 +27,8 @@ namespace Infragistics.Win.UltraWinSpreadsheet
 		/// </summary>
 		private static readonly object
 			ScaleHeaderFontKey = new object(),
-			ScaleToFitFontKey = new object()
+			ScaleToFitFontKey = new object(),
+			UnderlineMetricsKey = new object()
 			;
 
 		#endregion // Constants
@@ -224,11 +225,12 @@ namespace Infragistics.Win.UltraWinSpreadsheet
 
 			Font font = this.GetWinFormsTextMetricsProviderFont( format );
 
-			// Unlike the formatted path, the available width here is not scaled by the zoom.
-			SizeF textSize = Control.MeasureStringF( g, text, font, (int)Math.Floor( availableWidth ), null, GdiDrawStringFlags.MeasureTrailingSpaces, null );
+			// As in the formatted path, the available width is scaled by the zoom.
+			SizeF textSize = Control.MeasureStringF( g, text, font, (int)Math.Floor( availableWidth * this.ZoomFactor ), null, GdiDrawStringFlags.MeasureTrailingSpaces, null );
 
-			// Only the width is divided by the cache's ZoomFactor; the height is left as measured.
+			// The width and height are divided by the cache's ZoomFactor.
 			textSize.Width /= (float)this.ZoomFactor;
+			textSize.Height /= (float)this.ZoomFactor;
 
 			return new WfSpreadsheetText( Size.Ceiling( textSize ), format, text );
 		}
@@ -398,8 +400,7 @@ namespace Infragistics.Win.UltraWinSpreadsheet
 
 		internal Font GetWinFormsTextMetricsProviderFont( WorksheetCellFormatData format )
 		{
-			// The provider is created once and shared by this method and GetUnderlineHeight, so
-			// whichever runs first sets its arguments.
+			// The provider is created once and cached; GetUnderlineHeight keeps its own provider.
 			var textMetricsProvider = this.GetCachedResource<WinFormsTextMetricsProvider>( true, null );
 			if ( textMetricsProvider == null )
 			{
@@ -414,15 +415,14 @@ namespace Infragistics.Win.UltraWinSpreadsheet
 
 		public override double GetUnderlineHeight( WorksheetCellFormatData format, double dpiY )
 		{
-			WinFormsTextMetricsProvider metrics = this.GetCachedResource<WinFormsTextMetricsProvider>( true, null );
+			WinFormsTextMetricsProvider metrics = this.GetCachedResource<WinFormsTextMetricsProvider>( true, UnderlineMetricsKey );
 
 			if ( metrics == null )
 			{
-				// When this runs first, the cached provider uses these arguments (false, scale 1)
-				// instead of the ZoomFactor used above.
+				// This provider is cached separately and uses these arguments (false, scale 1).
 				metrics = this.CacheResource<WinFormsTextMetricsProvider>( true, 
 															new WinFormsTextMetricsProvider( this.Control.Implementation.Workbook, false, 1f ), 
-															null );
+															UnderlineMetricsKey );
 			}
 
 			double underlineHeight = metrics.GetUnderlineHeight( format );
