@@ -72,6 +72,9 @@ namespace Infragistics.Win.UltraWinTree
 			// appearance sets no font.
 			UltraTree tree = this.column.Control;
 
+			if (tree == null)
+				return Size.Empty;
+
 			Font fontOverride = null;
 			Graphics graphics = TreeUtils.GetCachedGraphics(tree);
 
