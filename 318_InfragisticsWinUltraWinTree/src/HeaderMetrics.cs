@@ -102,7 +102,7 @@ namespace Infragistics.Win.UltraWinTree
 			// or below the text instead of beside it.
 			bool imageContributesToHeight = !appImageSize.IsEmpty && 
 				appData.ImageHAlign == HAlign.Center && 
-				(appData.ImageVAlign == VAlign.Top || appData.ImageHAlign == HAlign.Right);
+				(appData.ImageVAlign == VAlign.Top || appData.ImageVAlign == VAlign.Bottom);
 
 			// find out if the image will contribute to the width
 			bool imageContributesToWidth = !appImageSize.IsEmpty &&
@@ -325,6 +325,7 @@ namespace Infragistics.Win.UltraWinTree
 			// value has been overriden (by the UI or via properties)
 			//
 			this.cachedDefaultHeaderSize = new Size(-1, -1);
+			this.metricsVersion = -1;
 		}
 		#endregion //Methods	
 	}
