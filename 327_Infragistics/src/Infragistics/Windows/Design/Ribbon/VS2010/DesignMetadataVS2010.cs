@@ -453,6 +453,21 @@ namespace Infragistics.Windows.Design.Ribbon.VS2010
 				builder.AddCustomAttributes("Infragistics.Windows.Ribbon.ToggleButtonTool",
 					new FeatureAttribute(typeof(Infragistics.Windows.Design.SmartTagFramework.SmartTagAdornerProvider)),
 					new FeatureAttribute(typeof(Infragistics.Windows.Design.SmartTagFramework.SmartTagContextMenuProvider)));
+				builder.AddCustomAttributes("Infragistics.Windows.Ribbon.RibbonTabItem",
+					new FeatureAttribute(typeof(Infragistics.Windows.Design.SmartTagFramework.SmartTagAdornerProvider)),
+					new FeatureAttribute(typeof(Infragistics.Windows.Design.SmartTagFramework.SmartTagContextMenuProvider)));
+				builder.AddCustomAttributes("Infragistics.Windows.Ribbon.CheckBoxTool",
+					new FeatureAttribute(typeof(Infragistics.Windows.Design.SmartTagFramework.SmartTagAdornerProvider)),
+					new FeatureAttribute(typeof(Infragistics.Windows.Design.SmartTagFramework.SmartTagContextMenuProvider)));
+				builder.AddCustomAttributes("Infragistics.Windows.Ribbon.ComboEditorTool",
+					new FeatureAttribute(typeof(Infragistics.Windows.Design.SmartTagFramework.SmartTagAdornerProvider)),
+					new FeatureAttribute(typeof(Infragistics.Windows.Design.SmartTagFramework.SmartTagContextMenuProvider)));
+				builder.AddCustomAttributes("Infragistics.Windows.Ribbon.MaskedEditorTool",
+					new FeatureAttribute(typeof(Infragistics.Windows.Design.SmartTagFramework.SmartTagAdornerProvider)),
+					new FeatureAttribute(typeof(Infragistics.Windows.Design.SmartTagFramework.SmartTagContextMenuProvider)));
+				builder.AddCustomAttributes("Infragistics.Windows.Ribbon.TextEditorTool",
+					new FeatureAttribute(typeof(Infragistics.Windows.Design.SmartTagFramework.SmartTagAdornerProvider)),
+					new FeatureAttribute(typeof(Infragistics.Windows.Design.SmartTagFramework.SmartTagContextMenuProvider)));
 
 				#endregion //SmartTag definitions
 
