@@ -26,7 +26,8 @@ namespace Infragistics.Windows.Design.Ribbon
 			// the actual height needs to be 144 since the tabs extend above the bounding border
 			Size defaultSize = new Size(280, 144);
 			
-			DesignTimeUtilities.SetPropValueHelper(item.Properties["Width"], defaultSize.Width);
+			// No Width is set: a fixed width would override the stretch alignment and center the
+			// ribbon at that width.
 			
 			DesignTimeUtilities.SetPropValueHelper(item.Properties["Height"], defaultSize.Height);					
 
