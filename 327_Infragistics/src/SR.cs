@@ -219,8 +219,9 @@ internal sealed class LocalizedCategoryAttribute : System.ComponentModel.Categor
     protected override string GetLocalizedString(string value)
     {
         // Category names go through the uncustomized lookup with the current UI culture; an
-        // unknown key gives an empty category.
-        return SR.GetUncustomizedString((CultureInfo)null, value);
+        // unknown key falls back to the given category name.
+        string localized = SR.GetUncustomizedString((CultureInfo)null, value);
+        return string.IsNullOrEmpty(localized) ? null : localized;
     }
 }
 
