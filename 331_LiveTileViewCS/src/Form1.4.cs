@@ -968,7 +968,6 @@ namespace LiveTileViewCS
             this.ultraComboEditor_TileSelection.Items.Add("TileLargeTextList01");
             this.ultraComboEditor_TileSelection.Items.Add("TileLargeTextList02");
             this.ultraComboEditor_TileSelection.Items.Add("TileLargeTextList03");
-            this.ultraComboEditor_TileSelection.Items.Add("TileLargeSmallImagesAndTextList04");
 
             this.ultraComboEditor_TileSelection.Items.Add("TileLargeImage");
             this.ultraComboEditor_TileSelection.Items.Add("TileLargeBlockAndText01");
@@ -990,6 +989,11 @@ namespace LiveTileViewCS
 
         private void OnUltraComboEditorTileSelectionChanged(object sender, EventArgs e)
         {
+            // A chosen template is kept; the list is refilled only while nothing is selected.
+            if (this.ultraComboEditor_TileSelection.SelectedIndex >= 0)
+            {
+                return;
+            }
             // Only indexes 0 to 3 are handled. With no selection (-1) nothing runs, so
             // SelectedItem is never dereferenced while it is null.
             switch (this.ultraComboTileResolution.SelectedIndex)
