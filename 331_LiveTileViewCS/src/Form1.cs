@@ -224,6 +224,19 @@ namespace LiveTileViewCS
 
                 // When true, one picture is shown at every scale. When false, the per-scale photo
                 // icons are put back.
+                // Images shown before this click; released once the new ones are in place.
+                List<Image> oldImages = new List<Image>
+                {
+                    tile.DefaultView.Image.Scale100Percent.Image,
+                    tile.DefaultView.Image.Scale140Percent.Image,
+                    tile.DefaultView.Image.Scale180Percent.Image,
+                    tile.DefaultView.Image.Scale80Percent.Image,
+                    tile.SmallImage.Scale100Percent.Image,
+                    tile.SmallImage.Scale140Percent.Image,
+                    tile.SmallImage.Scale180Percent.Image,
+                    tile.SmallImage.Scale80Percent.Image
+                };
+
                 if (_photoSwitch == true)
                 {
                     _image = new Bitmap(ImagePath + "Caribbean-Medium-75.png");
@@ -253,6 +266,12 @@ namespace LiveTileViewCS
                 }
                 // Flips after each click, so clicks alternate between the two looks.
                 _photoSwitch = !_photoSwitch;
+
+                foreach (Image oldImage in oldImages.Distinct())
+                {
+                    if (oldImage != null)
+                    { oldImage.Dispose(); }
+                }
             }
             if (e.Tile.Key == "LT_Wide_Image_Collection")
             {
@@ -273,21 +292,27 @@ namespace LiveTileViewCS
             _pictureBox.Dock = DockStyle.Fill;
 
             string[] Pictures = { "nyc-1", "nyc-2", "nyc-3", "nyc-4" };
-            // Every call appends these four images to the list that TimerTick cycles through.
-            foreach (string picture in Pictures)
+            // The four images are loaded once into the list that TimerTick cycles through.
+            if (_imagesForPictureBox.Count == 0)
             {
-                _image = new Bitmap(ImagePath + picture + ImageExt);
-                _imagesForPictureBox.Add(_image);
+                foreach (string picture in Pictures)
+                {
+                    _image = new Bitmap(ImagePath + picture + ImageExt);
+                    _imagesForPictureBox.Add(_image);
+                }
             }
 
             splitContainer1.Panel2.Controls.Add(_pictureBox);
 
-            _timer = new DispatcherTimer();
+            if (_timer == null)
+            {
+                _timer = new DispatcherTimer();
+                _timer.Tick += TimerTick;
+            }
 
             // A zero interval makes the first tick, and so the first picture, come as soon as the
             // dispatcher runs. TimerTick then sets the real 2-second delay.
             _timer.Interval = TimeSpan.FromSeconds(0);
-            _timer.Tick += TimerTick;
 
             _timer.Start();
         }
@@ -464,6 +489,7 @@ namespace LiveTileViewCS
             {
                 _timer.Stop();
                 this.splitContainer1.Panel2.Controls.RemoveByKey("pictureBox");
+                _pictureBox.Dispose();
                 ultraLiveTileView1.Visible = true;
                 btnBackToTileView.Enabled = false;
             }
