@@ -146,6 +146,8 @@ namespace LogicalDay_CS
 			if (message.Length > 0)
 				this.txtMessage.Text = message;
 
+			this.cmdOk.Enabled = false;
+
 			return this.ShowDialog();
 		}
 
