@@ -42,6 +42,7 @@ namespace MyFinances.Presentation
       label1.ForeColor = System.Drawing.Color.Gray;
       label1.Text = Properties.MainView_Strings.PlaceholderViewMessage;
       this.Controls.Add(label1);
+      label1.BringToFront();
     }
     #endregion Construction
 
