@@ -27,6 +27,7 @@ namespace Office2010_Style_RibbonCS
 
         UltraMonthViewMulti ultraMonthViewMulti1;
         UltraListView ultraListView1;
+        private Image applicationMenuButtonImage;
 
         public Form1()
         {
@@ -402,7 +403,7 @@ namespace Office2010_Style_RibbonCS
             this.ultraToolbarsManager1.Tools.Add(fontSizeComboTool);
 
             // create a state button tool used as a dialog launcher
-            ButtonTool clipboardDialogLauncher = this.CreateStateButtonTool("ClipboardDialogLauncher", "Clipboard", -1, -1);
+            StateButtonTool clipboardDialogLauncher = this.CreateStateButtonTool("ClipboardDialogLauncher", "Clipboard", -1, -1);
             StateButtonTool fontDialogLauncher = this.CreateStateButtonTool("FontDialogLauncher", "Font", -1, -1);
 
             string tooltipText = rm.GetString("DialogLauncherToolTip");
@@ -699,9 +700,11 @@ namespace Office2010_Style_RibbonCS
             }
             else
             {
-                // The resource is looked up in the assembly under Form1's namespace. A new Image
-                // is loaded on every switch to a style other than Office2010 or ScenicRibbon.
-                Image img = Image.FromStream(typeof(Form1).Assembly.GetManifestResourceStream(typeof(Form1), "ig_office_icon.png")); this.ultraToolbarsManager1.Ribbon.ApplicationMenuButtonImage = img;
+                // The resource is looked up in the assembly under Form1's namespace. The Image
+                // is loaded once and reused on later switches to a style other than Office2010 or ScenicRibbon.
+                if (this.applicationMenuButtonImage == null)
+                    this.applicationMenuButtonImage = Image.FromStream(typeof(Form1).Assembly.GetManifestResourceStream(typeof(Form1), "ig_office_icon.png"));
+                Image img = this.applicationMenuButtonImage; this.ultraToolbarsManager1.Ribbon.ApplicationMenuButtonImage = img;
             }
         }
 
