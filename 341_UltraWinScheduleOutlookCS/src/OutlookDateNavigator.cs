@@ -389,8 +389,8 @@ namespace UltraWinSchedule_Outlook_CS
 				// If the total selected days are greater than the max days, then
 				// truncate the selection before the range is entered into the
 				// SelectedDateRanges collection.
-				if ((int)totalSelectedDateSpan.TotalDays > maxSelectableDays)
-					endDate = startDate.AddDays(maxSelectableDays);
+				if ((int)totalSelectedDateSpan.TotalDays >= maxSelectableDays)
+					endDate = startDate.AddDays(maxSelectableDays - 1);
 
 				// Add the range in to the memory collection.
 				//
