@@ -365,11 +365,13 @@ namespace Infragistics.Win.UltraWinSchedule.Samples
                 if (value is DateRecurrence)
                 {
                     // The dialog starts from the current recurrence.
-                    RecurrenceDialog dlg = new RecurrenceDialog(value as DateRecurrence);
-                    dlg.ShowDialog();
+                    using (RecurrenceDialog dlg = new RecurrenceDialog(value as DateRecurrence))
+                    {
+                        dlg.ShowDialog();
 
-                    if (RecurrenceDialogResult.OK == dlg.Result)
-                        return dlg.DateRecurrence;
+                        if (RecurrenceDialogResult.OK == dlg.Result)
+                            return dlg.DateRecurrence;
+                    }
                 }
                 
                 return value;
