@@ -43,6 +43,8 @@ namespace Infragistics.Win.UltraWinSchedule.Samples
         private void InitializeUI()
         {
             // Calendar Info 
+            if (this.components == null)
+                this.components = new System.ComponentModel.Container();
             this.calendarInfo = new UltraCalendarInfo(this.components);
             this.calendarLook = new UltraCalendarLook(this.components);
 
