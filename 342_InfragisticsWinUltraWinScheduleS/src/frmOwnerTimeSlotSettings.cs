@@ -1189,7 +1189,8 @@ namespace Infragistics.Win.UltraWinSchedule.Samples
 						if(this.optTimeRangeAppearances.Checked)
 						{
 							TimeRangeAppearance timeRangeAppearance = addedObjectFromCollection as TimeRangeAppearance;
-							timeRangeAppearance.Appearance.BackColor = this.timeRangeDefaultColor;
+							if (timeRangeAppearance != null)
+								timeRangeAppearance.Appearance.BackColor = this.timeRangeDefaultColor;
 							this.CurrentTimeRangeAppearance = timeRangeAppearance;
 						}
 							// If the radio button indicates the mode is working hours, update the WorkingHourAppearances.
@@ -1502,7 +1503,7 @@ namespace Infragistics.Win.UltraWinSchedule.Samples
 				if (fileName.Length == 0)
 					return;
 
-				using (FileStream file = new FileStream(fileName, FileMode.OpenOrCreate, FileAccess.ReadWrite))
+				using (FileStream file = new FileStream(fileName, FileMode.Create, FileAccess.ReadWrite))
 				{
 					// Save the date settings for the owner to a file.
 					file.Position = 0;
