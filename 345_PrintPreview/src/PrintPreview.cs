@@ -114,6 +114,7 @@ namespace PrintPreview
 			}
 
 			// Setup the page header
+			e.DefaultLogicalPageLayoutInfo.PageHeader = this.txtTitle.Text;
 			e.DefaultLogicalPageLayoutInfo.PageHeaderHeight = 40;
 			e.DefaultLogicalPageLayoutInfo.PageHeaderAppearance.FontData.Bold = DefaultableBoolean.True;
 			e.DefaultLogicalPageLayoutInfo.PageHeaderAppearance.TextHAlign = HAlign.Center;
