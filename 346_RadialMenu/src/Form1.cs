@@ -118,6 +118,8 @@ namespace RadialMenu
 
 			// The expanded menu shows CenterIcon_01 and the collapsed menu shows the text icon. A
 			// new Bitmap is built on each click.
+			_centerIcon01.Position = 0;
+			_centerIconText.Position = 0;
 			if (e.Action == CenterButtonClickAction.MenuExpanded)
 				ultraRadialMenu1.CenterTool.ToolSettings.CenterButtonAppearance.Image = ultraRadialMenu1.Expanded ?
 																								 new Bitmap(Image.FromStream(_centerIcon01)) :
@@ -272,6 +274,7 @@ namespace RadialMenu
 			if (_centerIconText == null)
 				return;
 
+			_centerIconText.Position = 0;
 			ultraRadialMenu1.CenterTool.ToolSettings.CenterButtonAppearance.Image = new Bitmap(Image.FromStream(_centerIconText));
 			string settingsFilePath =
 				Path.Combine(Path.GetDirectoryName(Application.ExecutablePath), "RadialMenuInitalSettings.xml");
@@ -379,7 +382,7 @@ namespace RadialMenu
 				textBox.SelectionFont == null)
 				return;
 
-			RadialMenuTool fontSizeTool = ultraRadialMenu1.CenterTool.FindToolByKey("FontSize");
+			RadialMenuTool fontSizeTool = ultraRadialMenu1.CenterTool.FindToolByKey("Font Size");
 			if (fontSizeTool == null)
 				return;
 
@@ -661,7 +664,7 @@ namespace RadialMenu
 				return;
 
 			// The Indent tool acts like the "Indect More" tool.
-			string text = rmTool.Text;
+			string text = rmTool.Key;
 
 			switch (text)
 			{
@@ -767,6 +770,7 @@ namespace RadialMenu
 
 			// Expanding the menu here also resets the center image to the text icon.
 			ultraRadialMenu1.Expanded = true;
+			_centerIconText.Position = 0;
 			ultraRadialMenu1.CenterTool.ToolSettings.CenterButtonAppearance.Image = new Bitmap(Image.FromStream(_centerIconText));
 
 			CurrentFontState();
