@@ -214,7 +214,7 @@ namespace RadialMenuDemo
                 return;
             }
 
-            RadialMenuTool fontSizeTool = this.ultraRadialMenu1.CenterTool.FindToolByKey("FontSize");
+            RadialMenuTool fontSizeTool = this.ultraRadialMenu1.CenterTool.FindToolByKey("Font Size");
             if (fontSizeTool == null)
             {
                 return;
@@ -230,9 +230,21 @@ namespace RadialMenuDemo
 
             if (currentRichTextBox.SelectionFont != null && (int)currentRichTextBox.SelectionFont.Size != 13)
             {
-                fontSizeGauge.Value = (int)currentRichTextBox.SelectionFont.Size;
+                // The gauge only shows the selection's size here; its ToolValueChanged must not
+                // write that size back to the text.
+                this.syncingFontSizeGauge = true;
+                try
+                {
+                    fontSizeGauge.Value = (int)currentRichTextBox.SelectionFont.Size;
+                }
+                finally
+                {
+                    this.syncingFontSizeGauge = false;
+                }
             }
         }
+
+        private bool syncingFontSizeGauge;
 
         /// <summary>
         /// Rebuilds the Font Type list from the installed families. Families without a Regular
@@ -854,6 +866,7 @@ namespace RadialMenuDemo
 
             addPageTab.Selected = true;
 
+            richTextEditor.SelectionChanged -= this.RichTextEditorSelectionChanged;
             richTextEditor.SelectionChanged += this.RichTextEditorSelectionChanged;
         }
 
@@ -1107,7 +1120,7 @@ namespace RadialMenuDemo
         private void ultraRadialMenu1_ToolValueChanged(object sender, RadialMenuToolValueChangedEventArgs e)
         {
             UltraTab selectedTab = this.ultraTabControl1.SelectedTab;
-            if (selectedTab == null)
+            if (selectedTab == null || this.syncingFontSizeGauge)
             {
                 return;
             }
@@ -1156,6 +1169,7 @@ namespace RadialMenuDemo
                 return;
             }
 
+            currentRichTextBox.SelectionChanged -= this.RichTextEditorSelectionChanged;
             currentRichTextBox.SelectionChanged += this.RichTextEditorSelectionChanged;
         }
 
