@@ -282,17 +282,21 @@ namespace RecurrenceDialog2003_CS
             {
                 // Set the recurrence to null first to allow the interpreation of
                 // completely new recurrence pattern.
-                e.Appointment.Recurrence = null;
+                Appointment target = (!e.Appointment.IsRecurringAppointmentRoot && e.Appointment.RecurringAppointmentRoot != null)
+                    ? e.Appointment.RecurringAppointmentRoot : e.Appointment;
+                target.Recurrence = null;
 
                 // On Remove the recurrence stays null.
                 if (dialog.Result == RecurrenceDialogResult.OK)
                 {
                     // A fresh object receives a copy, so the appointment does not hold the
                     // dialog's instance.
-                    e.Appointment.Recurrence = new AppointmentRecurrence();
-                    e.Appointment.Recurrence.InitializeFrom(dialog.Recurrence, false);
+                    target.Recurrence = new AppointmentRecurrence();
+                    target.Recurrence.InitializeFrom(dialog.Recurrence, false);
                 }
             }
+
+            dialog.Dispose();
         }
     }
 }
