@@ -947,7 +947,7 @@ namespace Ribbon_At_Runtime
 
             ToolBase toolOpen = new ButtonTool("Open");
             toolOpen.SharedProps.Caption = Resources.Open;
-            toolOpen.CustomizedImage = this.ilLarge.Images[LargeImageIndexClose];
+            toolOpen.CustomizedImage = this.ilLarge.Images[LargeImageIndexOpen];
             appMenu.ToolAreaLeft.Tools.Add(toolOpen);
 
             ToolBase toolSave = new ButtonTool("Save");
@@ -957,7 +957,7 @@ namespace Ribbon_At_Runtime
 
             ToolBase toolClose = new ButtonTool("Close");
             toolClose.SharedProps.Caption = Resources.Close;
-            toolClose.CustomizedImage = this.ilLarge.Images[LargeImageIndexOpen];
+            toolClose.CustomizedImage = this.ilLarge.Images[LargeImageIndexClose];
             // "Close" starts a new run in the left area, separated from New, Open and Save.
             toolClose.InstanceProps.IsFirstInGroup = true;
             appMenu.ToolAreaLeft.Tools.Add(toolClose);
@@ -1753,9 +1753,10 @@ namespace Ribbon_At_Runtime
         private void cboQatPosition_SelectionChanged(object sender, System.EventArgs e)
         {
             // The combo's items are the QuickAccessToolbarLocation values added in Form1_Load, so
-            // a selected item's Value casts back to that enum.
-            this.ultraToolbarsManager1.Ribbon.QuickAccessToolbar.Location =
-                (QuickAccessToolbarLocation)this.cboQatPosition.Value;
+            // a selected item's Value casts back to that enum; typed text or null is skipped.
+            if (this.cboQatPosition.Value is QuickAccessToolbarLocation)
+                this.ultraToolbarsManager1.Ribbon.QuickAccessToolbar.Location =
+                    (QuickAccessToolbarLocation)this.cboQatPosition.Value;
         }
 
         #endregion cboQatPosition_SelectionChanged
@@ -1781,8 +1782,9 @@ namespace Ribbon_At_Runtime
         private void cboColorScheme_SelectionChanged(object sender, System.EventArgs e)
         {
             // The combo's items are the Office2007ColorScheme values added in Form1_Load, so the
-            // cast holds for a selected item.
-            Office2007ColorTable.ColorScheme = (Office2007ColorScheme)this.cboColorScheme.Value;
+            // cast holds for a selected item; typed text or null is skipped.
+            if (this.cboColorScheme.Value is Office2007ColorScheme)
+                Office2007ColorTable.ColorScheme = (Office2007ColorScheme)this.cboColorScheme.Value;
         }
 
         #endregion cboColorScheme_SelectionChanged
