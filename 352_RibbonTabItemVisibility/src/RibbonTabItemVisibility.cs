@@ -42,6 +42,10 @@ namespace RibbonTabItemVisibility
         {
             // Position i in the list is taken as enum value i, which holds only while the list
             // comes from Enum.GetValues in InitializeForm.
+            if (cmboTabItemVisibility.SelectedIndex < 0)
+            {
+                return;
+            }
             _ribbon.TabItemArea =
                 (TabItemAreaDisplayStyle)cmboTabItemVisibility.SelectedIndex;
         }
