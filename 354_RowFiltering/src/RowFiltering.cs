@@ -192,6 +192,8 @@ namespace RowFiltering
             this.ultraGrid1.DisplayLayout.AutoFitStyle = AutoFitStyle.ResizeAllColumns;
             // This matches the checkbox, which the designer starts as checked.
             this.ultraGrid1.DisplayLayout.Override.AllowRowFiltering = DefaultableBoolean.True;
+            // Apply the filter mode that the option set shows, now that the child band exists.
+            this.optionRowFilterMode_ValueChanged(this.optionRowFilterMode, EventArgs.Empty);
             foreach (RowFilterAction rowFilterAction in Enum.GetValues(typeof (RowFilterAction)))
             {
                 this.cmbRowFilterAction.Items.Add(rowFilterAction);
