@@ -146,9 +146,9 @@ namespace Infragistics.Samples
             // The handler can fire before any nodes have been added.
             if (ultraTree1.Nodes.Count > 0)
             {
-                // The "#.0" format drops the leading zero. For example, 5.0 becomes "5.0" and 0.5
-                // becomes ".5".
-                this.ultraTree1.Nodes[editableValueOverlay.Name].Text = editableValueOverlay.Name + value.ToString("#.0");
+                // The "0.0" format keeps the leading zero. For example, 5.0 becomes "5.0" and 0.5
+                // becomes "0.5".
+                this.ultraTree1.Nodes[editableValueOverlay.Name].Text = editableValueOverlay.Name + " " + value.ToString("0.0");
             }
         }
 
@@ -267,9 +267,11 @@ namespace Infragistics.Samples
                 Rectangle rect = new Rectangle();
                 rect.Width = image.Width;
                 rect.Height = image.Height;
-                SolidBrush br = new SolidBrush(c);
-
-                Graphics.FromImage(image).FillRectangle(br, rect);
+                using (SolidBrush br = new SolidBrush(c))
+                using (Graphics g = Graphics.FromImage(image))
+                {
+                    g.FillRectangle(br, rect);
+                }
 
                 //Add the image 
                 node.LeftImages.Add(image);
