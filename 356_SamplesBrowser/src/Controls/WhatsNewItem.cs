@@ -86,7 +86,7 @@ namespace SamplesBrowser.Controls
 
 			ultraFormattedLinkLabel1.Left = ultraPictureBox1.Right + padding;
 			ultraFormattedLinkLabel1.Top = (this.Height - ultraFormattedLinkLabel1.Height) / 2;
-			ultraFormattedLinkLabel1.Width = this.Width - ultraFormattedLinkLabel1.Width;
+			ultraFormattedLinkLabel1.Width = this.Width - ultraFormattedLinkLabel1.Left;
 		}
 	}
 }
