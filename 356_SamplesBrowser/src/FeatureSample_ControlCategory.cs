@@ -140,7 +140,7 @@ namespace SamplesBrowser
             return this.Name.GetHashCode();
         }
 
-        public string ToString()
+        public override string ToString()
         {
             return this.Category + "-" + this.DisplayText;
         }
