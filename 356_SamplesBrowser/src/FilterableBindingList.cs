@@ -109,7 +109,7 @@ namespace SamplesBrowser
             // the fresh view stale again.
             this.doNotBumpFilteredListVersion = true;
 
-            bool filteredListRaiseListChangedEventsValue = this.FullList.RaiseListChangedEvents;
+            bool filteredListRaiseListChangedEventsValue = this.FilteredList.RaiseListChangedEvents;
             this.FilteredList.RaiseListChangedEvents = false;
 
             try
