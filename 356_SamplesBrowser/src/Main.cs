@@ -51,7 +51,9 @@ namespace SamplesBrowser
 
                     // The MSBuild 4.0 tools folder comes from the registry; the executable must
                     // also exist on disk before it is cached.
-                    string fileName = Path.Combine((string)registryKey.GetValue("MSBuildToolsPath"), "msbuild.exe");
+                    string toolsPath = (string)registryKey.GetValue("MSBuildToolsPath");
+                    registryKey.Close();
+                    string fileName = Path.Combine(toolsPath, "msbuild.exe");
 
                     if (File.Exists(fileName) == false)
                     {
@@ -98,6 +100,7 @@ namespace SamplesBrowser
             Console.WriteLine(process.StandardOutput.ReadToEnd());
 
             process.WaitForExit();
+            process.Dispose();
         }
 
         public static void BuildSolutionIfNeeded(string solutionFileName)
