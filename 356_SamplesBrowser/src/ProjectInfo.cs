@@ -49,7 +49,7 @@ namespace SamplesBrowser
         /// </summary>
         internal bool DoesProjectNeedRebuild()
         {
-            if (!this.AssemblyFile.Exists)
+            if (this.AssemblyFile == null || !this.AssemblyFile.Exists)
             {
                 return true;
             }
@@ -120,6 +120,10 @@ namespace SamplesBrowser
             catch (Exception)
             {
 
+            }
+            finally
+            {
+                reader.Close();
             }
 
             return false;
@@ -315,6 +319,10 @@ namespace SamplesBrowser
             {
 
             }
+            finally
+            {
+                reader.Close();
+            }
 
             // Release output is preferred. File.Exists(null) is false, so a missing Release
             // OutputPath also falls back to Debug.
@@ -325,8 +333,14 @@ namespace SamplesBrowser
                 assemblyFilename = GetAssemblyFilename(projectFile, debugOutputPath, assemblyName, outputType);
             }
 
-            FileInfo assemblyFile = new FileInfo(assemblyFilename);
-            ProjectInfo.FixUpOutputPath(ref assemblyFile);
+            // Without an output path there is no assembly file; the info keeps AssemblyFile null,
+            // which the callers log as a project with no assembly file.
+            FileInfo assemblyFile = null;
+            if (null != assemblyFilename)
+            {
+                assemblyFile = new FileInfo(assemblyFilename);
+                ProjectInfo.FixUpOutputPath(ref assemblyFile);
+            }
 
             var projInfo = new ProjectInfo(solutionFile, projectFile, assemblyFile, codeFileInfos);
             ValidationManager.ValidateOutputPaths(projInfo, debugOutputPath, releaseOutputPath);
