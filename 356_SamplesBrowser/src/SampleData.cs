@@ -598,6 +598,10 @@ namespace SamplesBrowser
             {
                 this.BuildSamplesList();
             }
+            else if (this.samples != null)
+            {
+                this.BuildCodeSearchIndices();
+            }
         }
 
         #endregion // OnAfterCreateNew
