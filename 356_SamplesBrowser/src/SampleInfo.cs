@@ -477,9 +477,8 @@ namespace SamplesBrowser
             if (String.IsNullOrEmpty(catagoriesResourceString))
                 return null;
 
-            // Duplicates are removed before trimming, so "A, A" yields two entries, "A" and "A",
-            // after the trim.
-            var hashedControls = new HashSet<string>(catagoriesResourceString.Split(SPLIT_CHARS, StringSplitOptions.RemoveEmptyEntries));
+            // Entries are trimmed before duplicates are removed, so "A, A" yields one entry.
+            var hashedControls = new HashSet<string>(catagoriesResourceString.Split(SPLIT_CHARS, StringSplitOptions.RemoveEmptyEntries).Select(s => s.Trim()));
             var list = new List<string>( hashedControls );
             for (int i = 0; i < list.Count; i++)
             {
@@ -501,7 +500,7 @@ namespace SamplesBrowser
 
             string rootPath = SampleData.RootSamplesFolder;
             if (rootPath == null)
-                return null;
+                return fileName;
 
             // The valid path and file name must contain the location of the Samples folder
             // it must end in backslash so the relative file name won't start with one
@@ -575,6 +574,10 @@ namespace SamplesBrowser
             if (!this.CanLaunchSampleExe)
                 return;
 
+            // Return if the sample exe could not be read as an assembly
+            if (this.AssemblyDefinition == null)
+                return;
+
             // Look at each resource in the assemblies so we can load the sample info
             foreach (AssemblyDefinition assemblyDefinition in this.AssemblyDefinitions)
             {
@@ -627,9 +630,10 @@ namespace SamplesBrowser
                                             break;
 
                                         case "sortorder":
-                                            // An unparsable value sets sortOrder to 0, replacing
-                                            // the default of 10.
-                                            int.TryParse(de.Value.ToString(), out this.sortOrder);
+                                            // An unparsable value keeps the default of 10.
+                                            int parsedSortOrder;
+                                            if (int.TryParse(de.Value.ToString(), out parsedSortOrder))
+                                                this.sortOrder = parsedSortOrder;
                                             break;
 
                                         case "displaytext":
