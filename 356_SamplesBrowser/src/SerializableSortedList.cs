@@ -30,8 +30,10 @@ namespace SamplesBrowser
                 return nameCompare;
             }
 
-            return this.List.IndexOf(x).CompareTo(this.List.IndexOf(y));
+            return this.sortPositions[x].CompareTo(this.sortPositions[y]);
         }
+
+        private Dictionary<SerializableSortedListItem, int> sortPositions;
 
         internal static SerializableSortedList CreateInstance()
         {
@@ -58,6 +60,17 @@ namespace SamplesBrowser
 
         public void Sort()
         {
+            if (this.List == null)
+            {
+                return;
+            }
+
+            this.sortPositions = new Dictionary<SerializableSortedListItem, int>(this.List.Count);
+            for (int i = 0; i < this.List.Count; i++)
+            {
+                this.sortPositions[this.List[i]] = i;
+            }
+
             this.List.Sort(this.SortComparison);
         }
 
