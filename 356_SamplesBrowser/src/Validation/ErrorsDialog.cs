@@ -71,6 +71,9 @@ namespace SamplesBrowser.Validation {
 					}
 				}
 
+				ultraToolbarsManager1.Tools["Rebuild Solution"].SharedProps.Visible = false;
+				ultraToolbarsManager1.Tools["Rebuild Solution"].SharedProps.Tag = null;
+
 				switch (errorType) {
 					case ErrorType.AssemblyFileForProjectNotFound:
 						ToolBase rebuildSolutionButton = ultraToolbarsManager1.Tools["Rebuild Solution"];
