@@ -93,7 +93,7 @@ namespace SamplesBrowser.Validation
 
                     string folder = Path.GetDirectoryName(LogFileName);
 
-                    if (!Directory.Exists(folder))
+                    if (!string.IsNullOrEmpty(folder) && !Directory.Exists(folder))
                     {
                         Directory.CreateDirectory(folder);
                     }
@@ -430,7 +430,7 @@ namespace SamplesBrowser.Validation
         /// <summary>
         /// Only the "\debug" and "\release" entries of invalidOutputPathStrings are acted on, and
         /// the switch ignores any other entry. The debug path is tested only against "\debug" and
-        /// the release path only against "\release". Both paths must be non-null.
+        /// the release path only against "\release". A null path is skipped.
         /// </summary>
         internal static void ValidateOutputPaths(ProjectInfo project, string outputPathDebug, string outputPathRelease)
         {
@@ -441,13 +441,13 @@ namespace SamplesBrowser.Validation
                     case @"\debug":
                         // Lowercasing makes the test ignore case. For example, "bin\Debug" becomes
                         // "bin\debug", which ends with "\debug", so it is logged.
-                        if (outputPathDebug.ToLower().EndsWith(invalidString))
+                        if (outputPathDebug != null && outputPathDebug.ToLower().EndsWith(invalidString))
                         {
                             LogSampleOutputPathIncorrectError(project, "Debug");
                         }
                         break;
                     case @"\release":
-                        if (outputPathRelease.ToLower().EndsWith(invalidString))
+                        if (outputPathRelease != null && outputPathRelease.ToLower().EndsWith(invalidString))
                         {
                             LogSampleOutputPathIncorrectError(project, "Release");
                         }
