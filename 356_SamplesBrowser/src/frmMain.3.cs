@@ -765,9 +765,9 @@ namespace SamplesBrowser
             textSearchQuery = textSearchQuery.Replace("+", "\\+");
             textSearchQuery = textSearchQuery.Replace("?", "\\?");
 
-            // A single-word query is wrapped in asterisks, so "a.b" becomes "*a\.b*". A query
+            // A non-empty single-word query is wrapped in asterisks, so "a.b" becomes "*a\.b*". A query
             // containing a space is passed on without wrapping.
-            if (!textSearchQuery.Contains(" "))
+            if (textSearchQuery.Length > 0 && !textSearchQuery.Contains(" "))
             {
                 if (!textSearchQuery.StartsWith("*"))
                 {
