@@ -13,8 +13,8 @@ namespace System.Data.Testing
 		static private DataTable tblOrd;
 		static private DataTable tblProd;
 		/// <summary>
-		/// Holds every order ID handed out and is never cleared, so IDs stay unique across all
-		/// rebuilds, not just within one table.
+		/// Holds the order IDs handed out for the current orders table. It is cleared on each
+		/// rebuild, so IDs stay unique within one table.
 		/// </summary>
 		static private ArrayList ordIDs = new ArrayList( );
 		static private Random rnd = new Random( );
@@ -177,6 +177,7 @@ namespace System.Data.Testing
 		static private void CreateOrdersTable()
 		{
 			tblOrd = new DataTable( "orders" );
+			ordIDs.Clear( );
 
 			DataColumn dc;
 			dc = new DataColumn( "ordID", typeof( int ) );
