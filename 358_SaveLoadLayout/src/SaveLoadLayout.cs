@@ -93,6 +93,8 @@ namespace SaveLoadLayout
 
             // fit columns
             e.Layout.AutoFitStyle = Infragistics.Win.UltraWinGrid.AutoFitStyle.ResizeAllColumns;
+            // the autofit combo shows the grid's style, so choosing None turns fitting off
+            cmbAutoSizeColumns.Value = e.Layout.AutoFitStyle;
 
             // synchronized column sizing
             e.Layout.Override.AllowColSizing = Infragistics.Win.UltraWinGrid.AllowColSizing.Synchronized;
