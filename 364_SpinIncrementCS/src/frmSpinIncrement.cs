@@ -148,7 +148,7 @@ namespace SpinIncrement_CS
 			ultraDateTimeEditor1.MaskInput = "{LOC}mm/dd/yyyy hh:mm:ss tt";
 			ultraDateTimeEditor1.MinDate = new DateTime(1990, 6, 1);
 			ultraDateTimeEditor1.MaxDate = new DateTime(2010, 8, 15);
-			ultraDateTimeEditor1.Value = DateTime.Now.Date;
+			ultraDateTimeEditor1.Value = DateTime.Now.Date > ultraDateTimeEditor1.MaxDate ? ultraDateTimeEditor1.MaxDate : DateTime.Now.Date;
 
 			// Inititalize the UltraMaskedEdit so that its spin buttons are displayed on the left side
 			// Also set its starting value, initial mask, min and max dates and how the spinning will affect the date/time portions of the value or whether it will be considered a string
@@ -160,7 +160,7 @@ namespace SpinIncrement_CS
 			ultraMaskedEdit1.InputMask = "{LOC}mm/dd/yyyy hh:mm:ss tt";
 			ultraMaskedEdit1.MinValue = new DateTime(1990, 6, 1);
 			ultraMaskedEdit1.MaxValue = new DateTime(2010, 8, 15);
-			ultraMaskedEdit1.Value = DateTime.Now.Date;
+			ultraMaskedEdit1.Value = DateTime.Now.Date > (DateTime)ultraMaskedEdit1.MaxValue ? (DateTime)ultraMaskedEdit1.MaxValue : DateTime.Now.Date;
 
 			// Initialize the min and max labels
 			InitializeLabels();
