@@ -1,5 +1,6 @@
 using System;
 using System.Xml;
+using System.Globalization;
 
 namespace Infragistics.Win.Samples
 {
@@ -93,9 +94,9 @@ namespace Infragistics.Win.Samples
                             // extract the current price from xml
                             try
                             {
-                                // decimal.Parse uses the current culture; on failure the field
+                                // decimal.Parse uses the invariant culture; on failure the field
                                 // keeps its earlier value, which is zero by default.
-                                this.current = decimal.Parse(xmlValue);
+                                this.current = decimal.Parse(xmlValue, CultureInfo.InvariantCulture);
                             }
                             catch
                             {
@@ -107,7 +108,7 @@ namespace Infragistics.Win.Samples
                             // extract the open price from xml
                             try
                             {
-                                this.open = decimal.Parse(xmlValue);
+                                this.open = decimal.Parse(xmlValue, CultureInfo.InvariantCulture);
                             }
                             catch
                             {
@@ -119,7 +120,7 @@ namespace Infragistics.Win.Samples
                             // extract high from xml
                             try
                             {
-                                this.high = decimal.Parse(xmlValue);
+                                this.high = decimal.Parse(xmlValue, CultureInfo.InvariantCulture);
                             }
                             catch
                             {
@@ -131,7 +132,7 @@ namespace Infragistics.Win.Samples
                             // extract low from xml
                             try
                             {
-                                this.low = decimal.Parse(xmlValue);
+                                this.low = decimal.Parse(xmlValue, CultureInfo.InvariantCulture);
                             }
                             catch
                             {
