@@ -64,6 +64,14 @@ namespace TabbedMdiManager_Basic_Features
             this.manager.PropertyChanged += new PropertyChangedEventHandler(this.OnManagerPropertyChanged);
         }
 
+        protected override void Dispose(bool disposing)
+        {
+            if (disposing)
+                this.UnhookManager();
+
+            base.Dispose(disposing);
+        }
+
         /// <summary>
         /// Subclasses set IsListDirty here; the rebuild itself is deferred to VerifyListContents.
         /// </summary>
