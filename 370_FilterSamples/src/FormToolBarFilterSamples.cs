@@ -415,13 +415,13 @@ namespace FilterSamples
             if (!formLoaded)
                 return;
 
-            // When cues are off, this returns before the popup menu sample is reset.
-            if (!this.ShowVisualCues)
-                return;
-
             // Leaving the popup menu demo hides the list box, clear button and panel it turned on.
             if (e.PreviousSelectedTab.Key == "creationPopupMenu")
                 ResetPopupMenuSample();
+
+            // When cues are off, this returns after the popup menu sample is reset.
+            if (!this.ShowVisualCues)
+                return;
 
             // An outer key maps to the selected inner tab, e.g. "drawFilters" with "drawLogo"
             // selected inside gives "drawLogo".
@@ -557,6 +557,8 @@ namespace FilterSamples
             // plot visual cues for each toolseparator in the Filter
             ToolSeparatorDrawFilter toolDrawFilter =
                 this.ucToolbarsManagerDraw.ToolBarsManager.DrawFilter as ToolSeparatorDrawFilter;
+            if (toolDrawFilter == null)
+                return;
             // Each separator gets one arrow. The arrow points at the side of the rectangle nearest
             // the form center.
             List<Rectangle> rectangles = toolDrawFilter.ToolSeparatorRectangles;
@@ -694,11 +696,11 @@ namespace FilterSamples
 
         private void checkBoxToolSeparatorDrawFilter_CheckedChanged(object sender, EventArgs e)
         {
-            // While a cue timer is pending, a toggle is ignored: the hook is not applied or
-            // removed.
+            // While a cue timer is pending, the hook is still applied or removed, but no new
+            // cue timer is started.
+            ApplyToolSeparatorDrawFilter();
             if (timer != null && timer.Enabled == true)
                 return;
-            ApplyToolSeparatorDrawFilter();
             if (this.ShowVisualCues == true && this.checkBoxToolSeparatorDrawFilter.Checked == true)
             {
                 timer = new Timer();
@@ -725,9 +727,9 @@ namespace FilterSamples
 
         private void checkBoxLogoDrawFilter_CheckedChanged(object sender, EventArgs e)
         {
+            ApplyLogoDrawFilter();
             if (timer != null && timer.Enabled == true)
                 return;
-            ApplyLogoDrawFilter();
             if (this.ShowVisualCues == true && this.checkBoxLogoDrawFilter.Checked == true)
             {
                 timer = new Timer();
