@@ -758,7 +758,12 @@ namespace UltraToolTipManager_Basic_Features
             {
                 // Image.FromFile keeps the file locked while the image is in use.
                 System.Drawing.Image img = Image.FromFile(fd.FileName);
+                System.Drawing.Image oldImage = ultraToolTipManager1.Appearance.Image as System.Drawing.Image;
                 ultraToolTipManager1.Appearance.Image = img;
+                if (oldImage != null && oldImage != img)
+                {
+                    oldImage.Dispose();
+                }
 
                 // The path is shown only after a successful load. On failure, the previous image
                 // and path stay, and the dialog still closes because FileOk is not cancelled.
