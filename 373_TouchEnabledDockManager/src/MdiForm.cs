@@ -21,7 +21,8 @@ namespace TouchEnabledDockManager
         private void OnPaint(object sender,PaintEventArgs e)
         {
             // GraphicsUnit.Pixel fixes the text at 18 pixels regardless of font scaling.
-            Font f = new Font(new FontFamily("Times New Roman"), 18.0f, FontStyle.Regular, GraphicsUnit.Pixel);
+            FontFamily ff = new FontFamily("Times New Roman");
+            Font f = new Font(ff, 18.0f, FontStyle.Regular, GraphicsUnit.Pixel);
             SolidBrush b = new SolidBrush(Color.FromArgb(255,  0, 0, 255));
             // Line2 is reloaded on every paint, so any value assigned from outside is replaced
             // before drawing.
@@ -31,6 +32,9 @@ namespace TouchEnabledDockManager
 
             e.Graphics.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias;
             e.Graphics.DrawString(Line2, f, b, new PointF(100.0f, 100.0f));
+            b.Dispose();
+            f.Dispose();
+            ff.Dispose();
             
         }
     }
