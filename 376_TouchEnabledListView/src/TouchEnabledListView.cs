@@ -158,6 +158,7 @@ namespace TouchEnabledListView
                     if (icon != null)
                     {
                         this._imageList1.Images.Add(fileInfo.Extension, icon);
+                        icon.Dispose();
                     }
                 }
 
