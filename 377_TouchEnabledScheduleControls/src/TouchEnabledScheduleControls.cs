@@ -240,7 +240,7 @@ namespace TouchEnabledScheduleControls
                 case "OpenButton":
                     {
                         // Open user interface to allow editing
-                        this.ultraCalendarInfo1.DisplayAppointmentDialog(this.appointment);
+                        this.ultraCalendarInfo1.DisplayAppointmentDialog(appointment);
                         break;
                     }
 
@@ -273,7 +273,7 @@ namespace TouchEnabledScheduleControls
         private void UltraDesktopAlert1DesktopAlertLinkClicked(object sender, DesktopAlertLinkClickedEventArgs e)
         {
             // Open user interface to allow editing
-            this.ultraCalendarInfo1.DisplayAppointmentDialog(this.appointment);
+            this.ultraCalendarInfo1.DisplayAppointmentDialog(e.WindowInfo.Data as Appointment ?? this.appointment);
         }
         #endregion Other Event Handlers
 
