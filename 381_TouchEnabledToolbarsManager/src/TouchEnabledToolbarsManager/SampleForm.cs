@@ -53,10 +53,10 @@ namespace TouchEnabledToolbarsManager
 
 	private void optTouchOnToolbars_ValueChanged(object sender, EventArgs e)
 	{
-	    // The cases match the text shown on the checked item, which ApplyResources sets from the
-	    // form's resources, not the fixed DataValue. If that text is changed or translated, no
-	    // case matches and the default branch leaves the setting as it was.
-	    switch (this.optTouchOnToolbars.CheckedItem.DisplayText)
+	    // The cases match the fixed DataValue of the checked item, not the text that
+	    // ApplyResources sets from the form's resources, so changed or translated texts still
+	    // match. Any other value falls to the default branch and leaves the setting as it was.
+	    switch (this.optTouchOnToolbars.CheckedItem.DataValue as string)
 	    {
 		case "Enable":
 		    _menuControl.TouchOnToolbar = DefaultableBoolean.True;
@@ -77,9 +77,9 @@ namespace TouchEnabledToolbarsManager
 
 	private void optTouchOnForm_ValueChanged(object sender, EventArgs e)
 	{
-	    // Same rule as the toolbar handler: only the exact texts "Enable" and "Disable" change
-	    // TouchOnForm, and any other text is ignored.
-	    switch (this.optTouchOnForm.CheckedItem.DisplayText)
+	    // Same rule as the toolbar handler: only the exact values "Enable" and "Disable" change
+	    // TouchOnForm, and any other value is ignored.
+	    switch (this.optTouchOnForm.CheckedItem.DataValue as string)
 	    {
 		case "Enable":
 		    _menuControl.TouchOnForm = true;
