@@ -89,7 +89,7 @@ namespace UltraGanttViewPrintDemo_CS
 				task121.Resources.Add("Kim");
 				task122.Resources.Add("Jun");
 				task123.Resources.Add("Daniel");
-				task13.Resources.Add("Kathy");
+				task13.Resources.Add("Kathey");
 				task131.Resources.Add("Jon");
 				task132.Resources.Add("Jane");
 
