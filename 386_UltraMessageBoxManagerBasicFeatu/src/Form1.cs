@@ -319,6 +319,14 @@ namespace UltraMessageBoxManagerBasicFeatures_CS
                 {
                     components.Dispose();
                 }
+                if(streamImage1 != null)
+                {
+                    streamImage1.Dispose();
+                }
+                if(stream != null)
+                {
+                    stream.Dispose();
+                }
             }
             base.Dispose( disposing );
         }
