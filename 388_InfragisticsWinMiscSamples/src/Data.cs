@@ -725,7 +725,7 @@ namespace Infragistics.Win.Misc.Samples
                 Patient p = patients[0];
 
                 // pick a random next dotor
-                int doctorIndex = rand.Next(doctors.Count - 1);
+                int doctorIndex = rand.Next(doctors.Count);
 
                 // Patients are handled in list order, and each gets at most one appointment. The
                 // result of MakeAppointment is ignored, so a patient whose chosen doctor has no
@@ -932,7 +932,8 @@ namespace Infragistics.Win.Misc.Samples
                     // The name is resolved relative to frmMain's namespace. If no such resource is
                     // embedded, the stream is null and loading the image fails.
                     using (System.IO.Stream defaultPerson = typeof(frmMain).Module.Assembly.GetManifestResourceStream(typeof(frmMain), "sil-male.png"))
-                        this.imagePicMale = Image.FromStream(defaultPerson);
+                    using (Image loaded = Image.FromStream(defaultPerson))
+                        this.imagePicMale = new Bitmap(loaded);
                 }
                 return this.imagePicMale;
             }
@@ -948,7 +949,8 @@ namespace Infragistics.Win.Misc.Samples
                 if (this.imagePicFemale == null)
                 {
                     using (System.IO.Stream defaultPerson = typeof(frmMain).Module.Assembly.GetManifestResourceStream(typeof(frmMain), "sil-female.png"))
-                        this.imagePicFemale = Image.FromStream(defaultPerson);
+                    using (Image loaded = Image.FromStream(defaultPerson))
+                        this.imagePicFemale = new Bitmap(loaded);
                 }
                 return this.imagePicFemale;
             }
