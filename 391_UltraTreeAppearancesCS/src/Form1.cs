@@ -346,8 +346,9 @@ namespace UltraTree_Appearances_CS
 			if (tnode == null)
 			{
 				// set none of the context menu items visible
+				DisplayTreeContextMenu.MenuItems[0].Visible = DisplayTree.ActiveNode != null;
 				DisplayTreeContextMenu.MenuItems[1].Visible = false;
-				// Items 0 (Single Node) and 5 (Control) are never hidden here.
+				// Item 5 (Control) is never hidden here; item 0 (Single Node) only when no node is active.
 				DisplayTreeContextMenu.MenuItems[2].Visible = false;
 				DisplayTreeContextMenu.MenuItems[3].Visible = false;
 				DisplayTreeContextMenu.MenuItems[4].Visible = false;
@@ -356,6 +357,7 @@ namespace UltraTree_Appearances_CS
 			}
 
 			// set only the specific one visible
+			DisplayTreeContextMenu.MenuItems[0].Visible = true;
 			DisplayTreeContextMenu.MenuItems[1].Visible = true;
 			DisplayTreeContextMenu.MenuItems[2].Visible = false;
 			DisplayTreeContextMenu.MenuItems[3].Visible = false;
@@ -549,10 +551,12 @@ namespace UltraTree_Appearances_CS
 				case "Nodes Collection":
 					// Follows whichever DisplayTree node is active at the moment of the double
 					// click.
+					if (DisplayTree.ActiveNode == null) return;
 					Overrideit = DisplayTree.ActiveNode.ParentNodesCollection.Override;
 					showtitle =  DisplayTree.ActiveNode.Text + " - ";
 					break;
 				case "Single Node":
+					if (DisplayTree.ActiveNode == null) return;
 					Overrideit = DisplayTree.ActiveNode.Override;
 					showtitle =  DisplayTree.ActiveNode.Text + " - ";
 					break;
