@@ -66,6 +66,7 @@ namespace Infragistics.Samples.Utilities
 				{
 					components.Dispose();
 				}
+				timer.Dispose();
 			}
 			base.Dispose( disposing );
 		}
@@ -117,7 +118,7 @@ namespace Infragistics.Samples.Utilities
                 this.timer.Tick += new System.EventHandler(this.OnTimerTick);
                 // Ten ticks at 0.1 opacity each take the form from fully opaque to zero. For
                 // example, a duration of 2000 gives 200 ms ticks.
-                this.timer.Interval = duration / 10;
+                this.timer.Interval = Math.Max(1, duration / 10);
 				timer.Enabled = true;
 			}
 			CalculateLocationAndSize();
@@ -141,6 +142,7 @@ namespace Infragistics.Samples.Utilities
 			this.Opacity -= 0.1;
 			if( this.Opacity <= 0.0 )
 			{
+				timer.Enabled = false;
 				this.Close();
 			}
 		}
