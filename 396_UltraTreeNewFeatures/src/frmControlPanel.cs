@@ -344,13 +344,10 @@ namespace UltraTree_NewFeatures
 
                     if (overrideWrapper.Override.EditorControl != null)
                     {
-                        // GetType().ToString() gives the namespace-qualified type name.
-                        string editor = overrideWrapper.Override.EditorControl.GetType().ToString();
-
-                        // On a DropDownList combo, setting Text selects the item whose display
-                        // text equals the editor's full type name. If no item matches,
-                        // SelectedIndex stays -1 and the fallback below picks index 0.
-                        cboEditorControl.Text = editor;
+                        // Selects the combo item that is the override's editor control itself.
+                        // If no item matches, SelectedIndex stays -1 and the fallback below picks
+                        // index 0.
+                        cboEditorControl.SelectedItem = overrideWrapper.Override.EditorControl;
 
                         // Selecting index 0 raises SelectedIndexChanged, and that handler calls
                         // ResetEditorControl on the override.
