@@ -105,8 +105,8 @@ namespace UltraTree_PerformAction_CS
             //
             foreach ( System.IO.DirectoryInfo dirInfo in ParentFolder.GetDirectories() )
             {
-                // An UnauthorizedAccessException from a deeper call ends this whole loop, not just
-                // one folder, so later sibling folders at this level are not added. The denied
+                // An UnauthorizedAccessException from a deeper call skips only that folder's
+                // subfolders, and later sibling folders at this level are still added. The denied
                 // folder's own node is already in the tree, because it is added before its
                 // GetDirectories call throws.
                 try
@@ -123,7 +123,7 @@ namespace UltraTree_PerformAction_CS
                     // If we don't have enough permissions to read the folder, stop trying
                     // to read the subfolders of this folder, and continue with the next folder.
                     // 
-                    break ;
+                    continue ;
                 }
             }
         }
