@@ -474,8 +474,7 @@ namespace UltraWinSchedule_Outlook_CS
             // we have to back up from the start date to get to it
             int setDayOfWeek = (int)this.ultraCalendarInfo1.FirstDayOfWeekResolved;
             int monthStartDayOfWeek = (int)monthStart.DayOfWeek;
-            int adjustment = (setDayOfWeek >= monthStartDayOfWeek) ? setDayOfWeek - monthStartDayOfWeek :
-                monthStartDayOfWeek - setDayOfWeek;
+            int adjustment = (monthStartDayOfWeek - setDayOfWeek + 7) % 7;
 
             // get the total # of weeks being displayed so we can
             // dynamically set the bottommost row of the month
@@ -693,6 +692,7 @@ namespace UltraWinSchedule_Outlook_CS
                         frmCalendarColoring coloring = new frmCalendarColoring(this.ultraCalendarLook1);
 
                         coloring.ShowDialog(this);
+                        coloring.Dispose();
                         break;
 
                     case "AddAppointment":
