@@ -148,7 +148,7 @@ namespace WinGaugeSamplesExplorerCS
                 try
                 {
                     // First, try CLR4
-                    Microsoft.Win32.RegistryKey key = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(Config.DataRegistryKeyClr4);
+                    using (Microsoft.Win32.RegistryKey key = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(Config.DataRegistryKeyClr4))
                     if (key != null)
                     {
                         string basePath = key.GetValue(null) as string;
@@ -165,7 +165,7 @@ namespace WinGaugeSamplesExplorerCS
                 try
                 {
                     // Then, try CLR2
-                    Microsoft.Win32.RegistryKey key = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(Config.DataRegistryKeyClr2);
+                    using (Microsoft.Win32.RegistryKey key = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(Config.DataRegistryKeyClr2))
                     if (key != null)
                     {
                         string basePath = key.GetValue(null) as string;
