@@ -175,9 +175,10 @@ namespace WinGaugeSamplesExplorerCS.Samples.Radial
 
 		private void RadialPrecision_Load(object sender, System.EventArgs e)
 		{
-			// Sets the editor again on load so the ValueChanged handler runs and the needle gets
+			// Sets the editor again on load and runs the ValueChanged handler so the needle gets
 			// the editor's precision.
 			this.ultraNumericEditor1.Value = 1D;
+			this.ultraNumericEditor1_ValueChanged(this.ultraNumericEditor1, EventArgs.Empty);
 		}
 	}
 }
