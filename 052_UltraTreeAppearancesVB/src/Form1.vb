@@ -319,9 +319,11 @@ Public Class Form1
                 Case "Nodes Collection"
                     ' These edits target whichever display node is active when the double-click
                     ' happens.
+                    If Me.DisplayTree.ActiveNode Is Nothing Then Return
                     overrideToEdit = Me.DisplayTree.ActiveNode.ParentNodesCollection.Override
                     formText = Me.DisplayTree.ActiveNode.Text & " - "
                 Case "Single Node"
+                    If Me.DisplayTree.ActiveNode Is Nothing Then Return
                     overrideToEdit = Me.DisplayTree.ActiveNode.Override
                     formText = Me.DisplayTree.ActiveNode.Text & " - "
             End Select

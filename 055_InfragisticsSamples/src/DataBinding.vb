@@ -27,6 +27,7 @@ Public Class DataBinding
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
+        RemoveHandler Me.Load, AddressOf Me.Form1Load
         AddHandler Me.Load, AddressOf Me.Form1Load
 
         AddHandler Me.AppointmentGrid.InitializeLayout, AddressOf Me.AppointmentGrid_InitializeLayout
@@ -473,7 +474,7 @@ Public Class DataBinding
          appointment("StartDateTime") = newStart
          appointment("EndDateTime") = newEnd
 
-         j = Rnd.Next(0, Owners.Length - 1)
+         j = Rnd.Next(0, Owners.Length)
          appointment("OwnerKey") = Owners(j)
 
          appointmentTable.Rows.Add(appointment)

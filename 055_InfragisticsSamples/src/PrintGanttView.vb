@@ -307,7 +307,7 @@ Partial Public Class PrintGanttView
 			task21_2.Resources.Add("Jun")
 			task21_3.Resources.Add("Daniel")
 
-			task3.Resources.Add("Kathy")
+			task3.Resources.Add("Kathey")
 			task31_1.Resources.Add("Jon")
 			task31_2.Resources.Add("Jane")
 

@@ -38,6 +38,7 @@ Public Partial Class WhiteBoardForm
 				Me.SetImage(bm)
 
 			Case "Clear"
+				If g IsNot Nothing Then g.Dispose()
 				g = Graphics.FromImage(ImageBuffer)
 				g.Clear(Color.White)
 				Me.pictureBox1.Refresh()
@@ -110,6 +111,7 @@ Public Partial Class WhiteBoardForm
 
 		Try
 			If StartingPoint.X <> -1 AndAlso StartingPoint.Y <> -1 Then
+				If g IsNot Nothing Then g.Dispose()
 				g = Graphics.FromImage(ImageBuffer)
 
 				If e.Button = System.Windows.Forms.MouseButtons.Left Then
@@ -190,21 +192,23 @@ Public Partial Class WhiteBoardForm
 		End If
 		' OriginalSize holds the largest client size seen so far, which the check above compares
 		' against.
-		Me.OriginalSize = Me.ClientSize
+		Me.OriginalSize = New Size(Math.Max(Me.OriginalSize.Width, Me.ClientSize.Width), Math.Max(Me.OriginalSize.Height, Me.ClientSize.Height))
 		Dim temp As Bitmap = Nothing
 		If Me.ImageBuffer IsNot Nothing Then
 			'Save the exist contents for later use before loosing them.
 			temp = CType(Me.ImageBuffer.Clone(), Bitmap)
 		End If
 		'Replace the existing ImageBuffer by a new substitute.
-		Me.ImageBuffer = New Bitmap(Me.pictureBox1.Width, Me.pictureBox1.Height)
+		Me.ImageBuffer = New Bitmap(Math.Max(Me.pictureBox1.Width, If(temp Is Nothing, 0, temp.Width)), Math.Max(Me.pictureBox1.Height, If(temp Is Nothing, 0, temp.Height)))
 
+		If Me.g IsNot Nothing Then Me.g.Dispose()
 		Me.g = Graphics.FromImage(Me.ImageBuffer)
 		'Clear the new ImageBuffer in case we will not draw something in a portion of it.
 		Me.g.Clear(Color.White)
 		If temp IsNot Nothing Then
-			'The new image buffer may be a little bigger than (at least same in size as) the previous image.
+			'The new image buffer is at least as large as the previous image in both directions.
 			Me.g.DrawImage(temp, New Rectangle(0, 0, temp.Width, temp.Height))
+			temp.Dispose()
 		End If
 
 		Me.pictureBox1.Image = Me.ImageBuffer

@@ -137,7 +137,7 @@ Public Partial Class MainDialog
     End Sub
 
     ''' <summary>
-    ''' Any error from opening or writing is discarded. Finally closes the stream whether or not
+    ''' Any error from opening or writing is shown in a message box. Finally closes the stream whether or not
     ''' SaveAsXML ran.
     ''' </summary>
     Private Sub menuItemSaveLayout_Click(ByVal sender As Object, ByVal e As EventArgs) Handles menuItemSaveLayout.Click
@@ -147,7 +147,8 @@ Public Partial Class MainDialog
             Try
                 stream = New FileStream(fileName, FileMode.OpenOrCreate, FileAccess.ReadWrite, FileShare.None)
                 Me.ultraDockManager1.SaveAsXML(stream)
-            Catch
+            Catch ex As Exception
+                MessageBox.Show(Me, ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Finally
                 If Not (stream Is Nothing) Then
                     stream.Close()

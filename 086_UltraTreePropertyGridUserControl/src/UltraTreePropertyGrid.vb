@@ -5,6 +5,7 @@ Public Class UltraTreePropertyGrid
     Private _selectedObject As Object = Nothing
     Private _reflectionSupport As UltraTreePropertyGrid_UserControl.ReflectionSupport = Nothing
     Private categorized As Boolean = False
+    Private _expandedObjects As New System.Collections.Generic.List(Of Object)
 
 #Region " Public Properties "
 
@@ -47,6 +48,7 @@ Public Class UltraTreePropertyGrid
         ' Cleared so the ReflectionSupport property builds a new instance for the current object
         ' instead of reusing the previous one.
         _reflectionSupport = Nothing
+        _expandedObjects.Clear()
         If _selectedObject IsNot Nothing Then
             Me.ultraTree1.ViewStyle = ViewStyle.OutlookExpress
             Me.ultraTree1.Indent = 15
@@ -135,8 +137,8 @@ Public Class UltraTreePropertyGrid
     End Sub
 
     ''' <summary>
-    ''' Recursively adds one child node per property of subObject, so the tree depth follows the
-    ''' object graph and is bounded only by the ancestor check in VerifySubObject.
+    ''' Recursively adds one child node per property of subObject. Each object is expanded at most
+    ''' once per tree; later occurrences are shown as leaf values.
     ''' </summary>
     Private Sub AddSubObjects(ByVal node As UltraTreeNode, ByVal subObject As Object, ByVal columnSet As UltraTreeColumnSet)
         ' Instances whose exact type is UltraTree are not expanded.
@@ -148,6 +150,8 @@ Public Class UltraTreePropertyGrid
             ' Only reference types other than String are expanded; value types and strings stay as
             ' leaf values.
             If Not (Not subobjectType.IsClass Or subobjectType Is GetType(String)) Then       'If this is a class and not a string
+                If _expandedObjects.Exists(Function(o) o Is subObject) Then Return
+                _expandedObjects.Add(subObject)
                 Dim refObject As New ReflectionSupport(subObject)
                 Dim i As Integer
                 With refObject

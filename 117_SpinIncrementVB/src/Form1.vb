@@ -138,7 +138,7 @@ Partial Public Class Form1
         ultraDateTimeEditor1.MaskInput = "{LOC}mm/dd/yyyy hh:mm:ss tt"
         ultraDateTimeEditor1.MinDate = New Date(1990, 6, 1)
         ultraDateTimeEditor1.MaxDate = New Date(2010, 8, 15)
-        ultraDateTimeEditor1.Value = Date.Now.Date
+        ultraDateTimeEditor1.Value = If(Date.Now.Date > ultraDateTimeEditor1.MaxDate, ultraDateTimeEditor1.MaxDate, Date.Now.Date)
 
         'UltraMaskedEdit
         ultraMaskedEdit1.SpinButtonDisplayStyle = Infragistics.Win.SpinButtonDisplayStyle.OnRight
@@ -149,7 +149,7 @@ Partial Public Class Form1
         ultraMaskedEdit1.InputMask = "{LOC}mm/dd/yyyy hh:mm:ss tt"
         ultraMaskedEdit1.MinValue = New Date(1990, 6, 1)
         ultraMaskedEdit1.MaxValue = New Date(2010, 8, 15)
-        ultraMaskedEdit1.Value = Date.Now.Date
+        ultraMaskedEdit1.Value = If(Date.Now.Date > CType(ultraMaskedEdit1.MaxValue, Date), CType(ultraMaskedEdit1.MaxValue, Date), Date.Now.Date)
 
         'labels
         InitializeLabels()

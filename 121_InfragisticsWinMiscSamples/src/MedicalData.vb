@@ -162,7 +162,7 @@ Public Class MedicalData
 
 			' make a random appointment
 			Dim nextPatient As Patient = remainingPatients(0)
-			Dim doctorIndex As Integer = randomGenerator.[Next](readonlyDoctors.Count - 1)
+			Dim doctorIndex As Integer = randomGenerator.[Next](readonlyDoctors.Count)
 			Dim selectedDoctor As Doctor = Doctors(doctorIndex)
 			_date.Date.Add(Doctor.WorkDayStart)
 			selectedDoctor.MakeAppointment(appointmentList, nextPatient, _date, MedicalAppointment.ThirtyMinutes)
@@ -179,7 +179,9 @@ Public Class MedicalData
 			If imagePicMale Is Nothing Then
 				Using imageStream As Stream = GetType(frmMain).[Module].Assembly.GetManifestResourceStream(GetType(frmMain), _
 					"sil-male.png")
-					imagePicMale = Image.FromStream(imageStream)
+					Using loaded As Image = Image.FromStream(imageStream)
+						imagePicMale = New Bitmap(loaded)
+					End Using
 				End Using
 			End If
 			Return imagePicMale
@@ -190,7 +192,9 @@ Public Class MedicalData
 		Get
 			If imagePicFemale Is Nothing Then
 				Using imageStream As Stream = GetType(frmMain).[Module].Assembly.GetManifestResourceStream(GetType(frmMain), "sil-male.png")
-					imagePicFemale = Image.FromStream(imageStream)
+					Using loaded As Image = Image.FromStream(imageStream)
+						imagePicFemale = New Bitmap(loaded)
+					End Using
 				End Using
 			End If
 			Return imagePicFemale

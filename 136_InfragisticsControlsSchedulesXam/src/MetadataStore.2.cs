@@ -24,7 +24,9 @@ namespace Infragistics.Controls.Schedules.XamGanttDesign
 				// Compares the host's main module name exactly, and case-sensitively, against
 				// "devenv.exe". Any other host, or the same file under different casing, yields
 				// false.
-				bool isDevenv = Process.GetCurrentProcess().MainModule.ModuleName.Equals("devenv.exe");
+				bool isDevenv;
+				using (Process currentProcess = Process.GetCurrentProcess())
+					isDevenv = currentProcess.MainModule.ModuleName.Equals("devenv.exe");
                 // Holds true only when ToolboxBrowsableBehaviorType resolves to a non-null value.
                 // This flag is passed to every ConstructToolboxBrowsableAttribute call below, so
                 // one lookup drives the toolbox visibility of all registered types.

@@ -55,7 +55,9 @@ namespace Infragistics.Controls.Charts.XamSurfaceChart3DDesign
                 // The comparison is exact and case-sensitive against the main module of the
                 // hosting process. Any other designer host goes down the non-Visual Studio branch
                 // of ConstructToolboxBrowsableAttribute.
-                bool runningUnderVisualStudio = Process.GetCurrentProcess().MainModule.ModuleName.Equals("devenv.exe");
+                bool runningUnderVisualStudio;
+                using (Process currentProcess = Process.GetCurrentProcess())
+                    runningUnderVisualStudio = currentProcess.MainModule.ModuleName.Equals("devenv.exe");
                 // This is true only when the reflective lookup of ToolboxBrowsableBehavior
                 // succeeded. Both flags are computed once per table build and passed to every
                 // ConstructToolboxBrowsableAttribute call below.

@@ -26,7 +26,7 @@ namespace Infragistics.Samples
             // The theme is optional. If no stream comes back, the app runs unstyled.
             Stream stream = ResourceManager.GetTheme("SampleBrowser.isl");
             if (stream != null)
-            { StyleManager.Load(stream); }
+            { StyleManager.Load(stream); stream.Dispose(); }
             #endregion
 
             // This must run before any window is created.

@@ -95,6 +95,14 @@ Public Class SettingsCombo
 
 #End Region ' HookManager
 
+    Protected Overrides Sub Dispose(disposing As Boolean)
+        If disposing Then
+            Me.UnhookManager()
+        End If
+
+        MyBase.Dispose(disposing)
+    End Sub
+
 
 #Region "OnManagerPropertyChanged"
     ''' <summary>

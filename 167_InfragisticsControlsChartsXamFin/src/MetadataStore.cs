@@ -105,11 +105,12 @@ namespace Infragistics.Controls.Charts.XamFinancialChartDesign
                 var builder = new AttributeTableBuilder();
                 				// The host is identified only by the file name of the current
                 				// process's main module.
-                				var currentProcess = System.Diagnostics.Process.GetCurrentProcess();
 				// String.Equals with no comparison argument is ordinal and case-sensitive. A main
 				// module named "DEVENV.EXE", or any other host, therefore takes the non-IDE
 				// branch, where only the ShouldAddIfNotVisualStudio resources decide visibility.
-				var isVS = currentProcess.MainModule.ModuleName.Equals("devenv.exe");
+				bool isVS;
+				using (var currentProcess = System.Diagnostics.Process.GetCurrentProcess())
+					isVS = currentProcess.MainModule.ModuleName.Equals("devenv.exe");
 				// Reads the static field, so this reflects the single lookup made at type
 				// initialisation, not a fresh search.
 				var supportsToolboxBrowsableBehavior = MetadataStore.ToolboxBrowsableBehaviorType != null;

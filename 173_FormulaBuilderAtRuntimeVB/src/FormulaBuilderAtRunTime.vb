@@ -154,6 +154,7 @@ Partial Public Class FormulaBuilderAtRunTime
             'Remove the event handlers
             RemoveHandler formulaBuilder.OperandInitializing, AddressOf Me.formulaBuilder_OperandInitializing
             RemoveHandler formulaBuilder.FunctionInitializing, AddressOf Me.formulaBuilder_FunctionInitializing
+            formulaBuilder.Dispose()
         End Try
 
     End Sub ' ShowFormulaBuilderDialog

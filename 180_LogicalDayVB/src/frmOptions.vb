@@ -36,6 +36,8 @@ Public Class frmOptions
             txtMessage.Text = message
         End If
 
+        cmdOk.Enabled = False
+
         Return ShowDialog()
 
     End Function

@@ -125,7 +125,9 @@ namespace Infragistics.Controls.Charts.XamSparklineDesign
             get
             {
                 // Check if this is VS
-                bool isVS = Process.GetCurrentProcess().MainModule.ModuleName.Equals("devenv.exe");
+                bool isVS;
+                using (Process currentProcess = Process.GetCurrentProcess())
+                    isVS = currentProcess.MainModule.ModuleName.Equals("devenv.exe");
 
                 // A null lookup result means the host's designer assembly has no three-state
                 // toolbox behavior, so only Yes/No attributes are produced.

@@ -27,7 +27,9 @@ namespace Infragistics.Controls.Grids.XamSpreadsheetDesign
             {
                 // The host is detected by the main module's file name. The comparison is ordinal
                 // and case-sensitive, so only the exact name devenv.exe counts as this host.
-                bool isVS = Process.GetCurrentProcess().MainModule.ModuleName.Equals("devenv.exe");
+                bool isVS;
+                using (Process currentProcess = Process.GetCurrentProcess())
+                    isVS = currentProcess.MainModule.ModuleName.Equals("devenv.exe");
                 // This is true only when the reflective lookup found the behavior enum. It is
                 // computed once per table build and reused for every type below.
                 bool isVS2013 = ToolboxBrowsableBehaviorType != null;

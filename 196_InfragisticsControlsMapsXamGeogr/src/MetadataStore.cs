@@ -112,7 +112,9 @@ namespace Infragistics.Controls.Maps.XamGeographicMapDesign
 				// other process gets the non-VS branch of ConstructToolboxBrowsableAttribute.
 				// Reading MainModule can throw in processes that deny module access, and this
 				// getter does not catch that.
-				bool isVS = Process.GetCurrentProcess().MainModule.ModuleName.Equals("devenv.exe");
+				bool isVS;
+				using (Process currentProcess = Process.GetCurrentProcess())
+					isVS = currentProcess.MainModule.ModuleName.Equals("devenv.exe");
                 // This is null when the designer assembly has no ToolboxBrowsableBehavior type,
                 // which forces the Yes/No attribute form.
                 bool supportsToolboxBrowsableBehavior = ToolboxBrowsableBehaviorType != null;

@@ -267,9 +267,8 @@ Public Class frmControlPanel
                        Me.PopulateEditorControlComboBox()
                    End If
                    If ow.Override.EditorControl IsNot Nothing Then
-                       Dim editorControlName As String = ow.Override.EditorControl.GetType().ToString()
-                       Me.cboEditorControl.Text = editorControlName
-                       ' No item text matched the editor's type name, so selection falls back to
+                       Me.cboEditorControl.SelectedItem = ow.Override.EditorControl
+                       ' No item is the override's editor control, so selection falls back to
                        ' index 0, the "None" entry.
                        If Me.cboEditorControl.SelectedIndex = -1 Then
                            Me.cboEditorControl.SelectedIndex = 0

@@ -14,6 +14,7 @@ Partial Public Class Form1
 
     Private ultraMonthViewMulti1 As Infragistics.Win.UltraWinSchedule.UltraMonthViewMulti
     Private ultraListView1 As Infragistics.Win.UltraWinListView.UltraListView
+    Private applicationMenuButtonImage As Image
 
 
 #Region "Initialize Ribbon"
@@ -765,9 +766,12 @@ Partial Public Class Form1
             ' The overload taking a Type prefixes the name with Form1's namespace.
             ' GetManifestResourceStream returns Nothing when no embedded resource has that full
             ' name, so the file name must match exactly.
-            Dim smallImage As Image = Image.FromStream(myAssembly.GetManifestResourceStream(GetType(Form1), "ig_office_icon.png"))
+            ' The image is loaded once and reused on later switches.
+            If applicationMenuButtonImage Is Nothing Then
+                applicationMenuButtonImage = Image.FromStream(myAssembly.GetManifestResourceStream(GetType(Form1), "ig_office_icon.png"))
+            End If
 
-            UltraToolbarsManager1.Ribbon.ApplicationMenuButtonImage = smallImage
+            UltraToolbarsManager1.Ribbon.ApplicationMenuButtonImage = applicationMenuButtonImage
 
             'need to clear Caption text set by default so Image isn't used as background image
             UltraToolbarsManager1.Ribbon.FileMenuButtonCaption = Nothing

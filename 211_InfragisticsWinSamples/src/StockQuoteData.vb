@@ -60,22 +60,22 @@ Public Class StockQuoteData
                             ' We parse the value instead of trying to change the XML's contents
                             ' since they may be familiar readers and would appreciate a decimal
                             ' value like "25.2" displayed as such in an XmlTextReader.
-                            Me._current = Decimal.Parse(value)
+                            Me._current = Decimal.Parse(value, System.Globalization.CultureInfo.InvariantCulture)
                         Catch innerEx As Exception
                         End Try
                     Case "open"
                         Try
-                            Me._open = Decimal.Parse(value)
+                            Me._open = Decimal.Parse(value, System.Globalization.CultureInfo.InvariantCulture)
                         Catch innerEx As Exception
                         End Try
                     Case "high"
                         Try
-                            Me._high = Decimal.Parse(value)
+                            Me._high = Decimal.Parse(value, System.Globalization.CultureInfo.InvariantCulture)
                         Catch innerEx As Exception
                         End Try
                     Case "low"
                         Try
-                            Me._low = Decimal.Parse(value)
+                            Me._low = Decimal.Parse(value, System.Globalization.CultureInfo.InvariantCulture)
                         Catch innerEx As Exception
                         End Try
                     Case "volume"

@@ -70,7 +70,7 @@ Public Class frmGanttViewPrintDemo
             lTask21.Resources.Add("Kim")
             lTask22.Resources.Add("Jun")
             lTask23.Resources.Add("Daniel")
-            lTask3.Resources.Add("Kathy")
+            lTask3.Resources.Add("Kathey")
 
             lTask31.Resources.Add("Jon")
             lTask32.Resources.Add("Jane")

@@ -19,6 +19,7 @@ namespace Infragistics.Samples
             if (stream != null)
             {
                 StyleManager.Load(stream);
+                stream.Dispose();
             }
 
             Application.EnableVisualStyles();

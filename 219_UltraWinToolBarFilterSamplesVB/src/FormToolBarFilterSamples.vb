@@ -112,14 +112,18 @@ Partial Public Class FormToolBarFilterSamples
        Private Sub tabControl_SelectedTabChanged(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinTabControl.SelectedTabChangedEventArgs) Handles tabControlMain.SelectedTabChanged, _
         tabControlDraw.SelectedTabChanged, tabControlCreation.SelectedTabChanged
 
-           If Not formLoaded OrElse Not showVisualCues Then
+           If Not formLoaded Then
                Return
-           Else
-               ' The popup-menu tab shows extra parts of the shared ucToolbarsManagerCreation, so
-               ' they are hidden again when that tab is left.
-               If e.PreviousSelectedTab.Key = "creationPopupMenu" Then
-                   ResetPopupMenuSample()
-               End If
+           End If
+
+           ' The popup-menu tab shows extra parts of the shared ucToolbarsManagerCreation, so
+           ' they are hidden again when that tab is left, also when cues are off.
+           If e.PreviousSelectedTab.Key = "creationPopupMenu" Then
+               ResetPopupMenuSample()
+           End If
+
+           If Not showVisualCues Then
+               Return
            End If
 
            ' A main-tab key resolves to its inner tab's key. For example, "creationFilters"
@@ -155,9 +159,9 @@ Partial Public Class FormToolBarFilterSamples
 
        Private Sub checkBoxToolSeparatorDrawFilter_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles checkBoxToolSeparatorDrawFilter.CheckedChanged
            ' cueTimer is shared by every delayed cue. While one is pending, this change is
-           ' neither applied nor cued.
+           ' still applied but not cued.
+           ApplyToolSeparatorDrawFilter()
            If cueTimer Is Nothing OrElse Not cueTimer.Enabled Then
-               ApplyToolSeparatorDrawFilter()
                If showVisualCues And checkBoxToolSeparatorDrawFilter.Checked Then
                    cueTimer = New Timer()
                    ' The cue is shown 500 ms later, after the toolbar has had a chance to redraw
@@ -170,8 +174,8 @@ Partial Public Class FormToolBarFilterSamples
        End Sub
 
        Private Sub checkBoxLogoDrawFilter_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles checkBoxLogoDrawFilter.CheckedChanged
+           ApplyLogoDrawFilter()
            If cueTimer Is Nothing OrElse Not cueTimer.Enabled Then
-               ApplyLogoDrawFilter()
                If showVisualCues And checkBoxLogoDrawFilter.Checked Then
                    cueTimer = New Timer()
                    cueTimer.Interval = 500
@@ -286,7 +290,10 @@ Partial Public Class FormToolBarFilterSamples
            cueTimer.Dispose()
            cueTimer = Nothing
 
-           Dim filter As ToolSeparatorDrawFilter = CType(Me.ucToolbarsManagerDraw.ToolBarsManager.DrawFilter, ToolSeparatorDrawFilter)
+           Dim filter As ToolSeparatorDrawFilter = TryCast(Me.ucToolbarsManagerDraw.ToolBarsManager.DrawFilter, ToolSeparatorDrawFilter)
+           If filter Is Nothing Then
+               Return
+           End If
 
            Dim rect As Rectangle
            For Each rect In filter.ToolSeparatorRectangles

@@ -71,7 +71,7 @@ Public Class VisualCueForm
             AddHandler timer.Tick, New EventHandler(AddressOf Me.OnTimerTick)
             ' Ten ticks of 0.1 opacity each take the form to zero. For example, a duration of 2000
             ' gives 200 ms ticks. A duration of zero or less never fades.
-            timer.Interval = CInt(duration / 10)
+            timer.Interval = Math.Max(1, CInt(duration / 10))
             timer.Enabled = True
         End If
         CalculateLocationAndSize()
@@ -97,6 +97,7 @@ Public Class VisualCueForm
         ' The tenth tick reaches zero because Opacity clamps below zero. That closes the form.
         Opacity = Opacity - 0.1
         If Opacity <= 0 Then
+            timer.Enabled = False
             Me.Close()
         End If
     End Sub

@@ -7,6 +7,9 @@ Partial Class VisualCueForm
         If disposing AndAlso Not components Is Nothing Then
             components.Dispose()
         End If
+        If disposing Then
+            timer.Dispose()
+        End If
         MyBase.Dispose(disposing)
     End Sub
 

@@ -136,6 +136,7 @@ Public Class SamplesForm
             writer.Close()
         Catch ex As Exception
             Infragistics.Win.UltraMessageBox.UltraMessageBoxManager.Show(Me, ex.Message, My.Resources.ErrorMessageTitle)
+            Return Nothing
         Finally
             ' Dispose runs whether or not writing failed, so the output file is released.
             If writer IsNot Nothing Then
@@ -143,8 +144,8 @@ Public Class SamplesForm
             End If
         End Try
 
-        ' The name is returned even after an error. LaunchDocument opens it only if a file by that
-        ' name exists in the current directory.
+        ' Nothing is returned after an error, so no stale file is opened. LaunchDocument opens the
+        ' name only if a file by that name exists in the current directory.
         Return fileName
     End Function
 
@@ -183,6 +184,7 @@ Public Class SamplesForm
             doc.Save(filename)
         Catch ex As Exception
             Infragistics.Win.UltraMessageBox.UltraMessageBoxManager.Show(Me, ex.Message, My.Resources.ErrorMessageTitle)
+            Return Nothing
         End Try
 
         Return filename
@@ -199,9 +201,9 @@ Public Class SamplesForm
             ' gets one glyph and every other level gets the other.
             blp.BulletText = CStr(IIf(blp.Level = 0, "l", "o"))
         End If
-        ' Indent is in inches because Unit is set to Inch before this call. Level 1 gives (1 - 1)
-        ' * 0.25 = 0, and level 0 gives -0.25.
-        blp.Indent = (blp.Level - 1) * 0.25F
+        ' Indent is in inches because Unit is set to Inch before this call. Level 0 gives (0 + 1)
+        ' * 0.25 = 0.25, and level 1 gives 0.5.
+        blp.Indent = (blp.Level + 1) * 0.25F
     End Sub
 
     Private Sub cmdGenerate_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdGenerate.Click

@@ -246,19 +246,23 @@ Partial Public Class Form1
 			.Name = "pictureBox", _
 			.Dock = DockStyle.Fill _
 		}
-		For Each tleTile As String In ltColl
-			_image = New Bitmap(ImagePath & tleTile & ImageExt)
-			_imagesForPictureBox.Add(_image)
-		Next
+		' The four images are loaded once into the list that TimerTick cycles through.
+		If _imagesForPictureBox.Count = 0 Then
+			For Each tleTile As String In ltColl
+				_image = New Bitmap(ImagePath & tleTile & ImageExt)
+				_imagesForPictureBox.Add(_image)
+			Next
+		End If
 
 		SplitContainer1.Panel2.Controls.Add(_pictureBox)
 		' An interval of zero makes the first image appear at once, and TimerTick then sets the
 		' interval to two seconds. The timer is created on the UI thread, so Tick runs there and
 		' can set the PictureBox image directly.
-		_timer = New DispatcherTimer() With { _
-			.Interval = TimeSpan.FromSeconds(0) _
-		}
-		AddHandler _timer.Tick, AddressOf TimerTick
+		If _timer Is Nothing Then
+			_timer = New DispatcherTimer()
+			AddHandler _timer.Tick, AddressOf TimerTick
+		End If
+		_timer.Interval = TimeSpan.FromSeconds(0)
 
 		_timer.Start()
 	End Sub
@@ -359,6 +363,7 @@ Partial Public Class Form1
 		If _timer IsNot Nothing AndAlso _timer.IsEnabled Then
 			_timer.[Stop]()
 			SplitContainer1.Panel2.Controls.RemoveByKey("pictureBox")
+			_pictureBox.Dispose()
 			UltraLiveTileView1.Visible = True
 
 			btnBackToTileView.Enabled = False

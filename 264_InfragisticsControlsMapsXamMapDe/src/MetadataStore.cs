@@ -138,7 +138,9 @@ namespace Infragistics.Controls.Maps.XamMapDesign
                 // The host is told apart by the main module's file name. The comparison is ordinal
                 // and case-sensitive, so "DEVENV.EXE" would not count as VS. Any other designer
                 // process falls to the non-VS branches.
-                bool isVS = Process.GetCurrentProcess().MainModule.ModuleName.Equals("devenv.exe");
+                bool isVS;
+                using (Process currentProcess = Process.GetCurrentProcess())
+                    isVS = currentProcess.MainModule.ModuleName.Equals("devenv.exe");
                 // This is null when the design tools assembly exports no type named
                 // "ToolboxBrowsableBehavior". In that case every call takes the plain Yes/No
                 // branches and Enum.ToObject is never reached with a null type.

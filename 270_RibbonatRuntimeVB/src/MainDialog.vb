@@ -260,7 +260,7 @@ Public Class MainDialog
 
         Dim openTool As ToolBase = New ButtonTool("Open")
         openTool.SharedProps.Caption = My.Resources.Open
-        openTool.CustomizedImage = Me.ilLarge.Images(LargeImageIndexClose)
+        openTool.CustomizedImage = Me.ilLarge.Images(LargeImageIndexOpen)
         appMenu.ToolAreaLeft.Tools.Add(openTool)
 
         Dim saveTool As ToolBase = New ButtonTool("Save")
@@ -270,7 +270,7 @@ Public Class MainDialog
 
         Dim closeTool As ToolBase = New ButtonTool("Close")
         closeTool.SharedProps.Caption = My.Resources.Close
-        closeTool.CustomizedImage = Me.ilLarge.Images(LargeImageIndexOpen)
+        closeTool.CustomizedImage = Me.ilLarge.Images(LargeImageIndexClose)
         ' IsFirstInGroup starts a new group in the menu, setting Close apart from the three
         ' buttons above it.
         closeTool.InstanceProps.IsFirstInGroup = True
@@ -881,9 +881,11 @@ Public Class MainDialog
 
     Private Sub cboQatPosition_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboQatPosition.SelectionChanged
 
-        ' The cast assumes Value holds a QuickAccessToolbarLocation item added in Form1_Load. A
-        ' Nothing value converts to the enum's zero member.
-        Me.ultraToolbarsManager1.Ribbon.QuickAccessToolbar.Location = CType(CType(sender, Infragistics.Win.UltraWinEditors.UltraComboEditor).Value, QuickAccessToolbarLocation)
+        ' Value is a QuickAccessToolbarLocation item added in Form1_Load; typed text or Nothing
+        ' leaves the location as it is.
+        If TypeOf CType(sender, Infragistics.Win.UltraWinEditors.UltraComboEditor).Value Is QuickAccessToolbarLocation Then
+            Me.ultraToolbarsManager1.Ribbon.QuickAccessToolbar.Location = CType(CType(sender, Infragistics.Win.UltraWinEditors.UltraComboEditor).Value, QuickAccessToolbarLocation)
+        End If
     End Sub
 
     Private Sub ultraToolbarsManager1_AfterRibbonTabSelected(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinToolbars.RibbonTabEventArgs) Handles ultraToolbarsManager1.AfterRibbonTabSelected
@@ -898,9 +900,10 @@ Public Class MainDialog
 
     Private Sub cboColorScheme_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboColorScheme.SelectionChanged
 
-        ' Same assumption as the QAT combo: Value must be an Office2007ColorScheme item added in
-        ' Form1_Load.
-        Infragistics.Win.Office2007ColorTable.ColorScheme = CType(CType(sender, Infragistics.Win.UltraWinEditors.UltraComboEditor).Value, Office2007ColorScheme)
+        ' As in the QAT combo: only an Office2007ColorScheme item added in Form1_Load is applied.
+        If TypeOf CType(sender, Infragistics.Win.UltraWinEditors.UltraComboEditor).Value Is Office2007ColorScheme Then
+            Infragistics.Win.Office2007ColorTable.ColorScheme = CType(CType(sender, Infragistics.Win.UltraWinEditors.UltraComboEditor).Value, Office2007ColorScheme)
+        End If
     End Sub
 
 

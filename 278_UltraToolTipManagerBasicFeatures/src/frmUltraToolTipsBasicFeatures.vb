@@ -216,7 +216,11 @@ Partial Public Class frmUltraToolTipsBasicFeatures
             ' Image.FromFile keeps the file open while the image is in use. The path is shown only
             ' after the load succeeds. On failure the previous image and path stay in place.
             Dim loadedImage As Image = Image.FromFile(dialog.FileName)
+            Dim oldImage As Image = TryCast(ultraToolTipManager1.Appearance.Image, Image)
             ultraToolTipManager1.Appearance.Image = loadedImage
+            If oldImage IsNot Nothing AndAlso oldImage IsNot loadedImage Then
+                oldImage.Dispose()
+            End If
             txtCustomImage.Text = dialog.FileName
         Catch ex As Exception
             Dim message As String = String.Format("Could not load image.{0}{1}", System.Environment.NewLine, ex.Message)

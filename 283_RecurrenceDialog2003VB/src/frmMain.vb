@@ -54,17 +54,22 @@ Partial Public Class frmMain
         If (dlg.Result = RecurrenceDialogResult.Save) Or (dlg.Result = RecurrenceDialogResult.RemoveRecurrence) Then
             ' Clearing first leaves the appointment non-recurring on RemoveRecurrence, and on Save
             ' replaces rather than merges the old pattern.
-            e.Appointment.Recurrence = Nothing
+            ' An occurrence's pattern belongs to its series root.
+            Dim target As Appointment = e.Appointment
+            If Not target.IsRecurringAppointmentRoot AndAlso target.RecurringAppointmentRoot IsNot Nothing Then target = target.RecurringAppointmentRoot
+            target.Recurrence = Nothing
 
             If dlg.Result = RecurrenceDialogResult.Save Then
                 ' initialize appointment pattern from recurrence dialog 
-                e.Appointment.Recurrence = New AppointmentRecurrence()
+                target.Recurrence = New AppointmentRecurrence()
                 ' The dialog's pattern is copied into a new object instead of assigning
                 ' dlg.Recurrence itself.
-                e.Appointment.Recurrence.InitializeFrom(dlg.Recurrence, False)
+                target.Recurrence.InitializeFrom(dlg.Recurrence, False)
             End If
 
         End If
+
+        dlg.Dispose()
 
     End Sub
 

@@ -16,7 +16,7 @@ namespace GanttView
 
         public DrawPhase GetPhasesToFilter(ref Infragistics.Win.UIElementDrawParams drawParams)
         {
-            return DrawPhase.AfterDrawFocus;
+            return DrawPhase.BeforeDrawFocus;
         }
     }
 }

@@ -105,7 +105,9 @@ namespace Infragistics.Controls.BarcodesDesign
                 // case-sensitively. Any other host name, including a differently cased one, takes
                 // the non-Visual Studio path. Reading MainModule can throw when the process's
                 // module information is not accessible.
-                bool isVS = System.Diagnostics.Process.GetCurrentProcess().MainModule.ModuleName.Equals("devenv.exe");
+                bool isVS;
+                using (System.Diagnostics.Process currentProcess = System.Diagnostics.Process.GetCurrentProcess())
+                    isVS = currentProcess.MainModule.ModuleName.Equals("devenv.exe");
                 // This is computed once here and passed to every call, so all types in this table
                 // agree on which path they take.
                 bool supportsTBB = ToolboxBrowsableBehaviorType != null;

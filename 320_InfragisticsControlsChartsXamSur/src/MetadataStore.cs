@@ -126,7 +126,9 @@ namespace Infragistics.Controls.Charts.XamSurfaceChart3DDesign
             get
             {
                 // Decides once per table build which toolbox branch every type below takes.
-                bool isVisualStudio = Process.GetCurrentProcess().MainModule.ModuleName.Equals(EXPECTED_PROCESS);
+                bool isVisualStudio;
+                using (Process currentProcess = Process.GetCurrentProcess())
+                    isVisualStudio = currentProcess.MainModule.ModuleName.Equals(EXPECTED_PROCESS);
                 // Captured here so every ConstructToolboxBrowsableAttribute call in this build
                 // sees the same answer.
                 bool supportsToolboxBrowsableBehavior = ToolboxBrowsableBehaviorType != null;

@@ -30,8 +30,9 @@ namespace Infragistics.Controls.Grids.XamPivotGridDesign
             {
                 // Identifies whether the current process is DevEnv.exe or not. DevEnv.exe is the 
                 // process that houses the VS IDE.
-                bool isVisualStudioDevEnv =
-                    Process.GetCurrentProcess().MainModule.ModuleName.Equals("devenv.exe");
+                bool isVisualStudioDevEnv;
+                using (Process currentProcess = Process.GetCurrentProcess())
+                    isVisualStudioDevEnv = currentProcess.MainModule.ModuleName.Equals("devenv.exe");
 
                 // Identifies whether ToolboxBrowsableAttribute has been defined. 
                 bool isToolboxBrowsableAttributeDefined = ToolboxBrowsableBehaviorType != null;

@@ -107,7 +107,9 @@ namespace Infragistics.Documents.RichTextDocumentDesign
                 // string.Equals(string) compares ordinally and is case-sensitive, so only the
                 // exact module name "devenv.exe" counts as the Visual Studio host. Any other
                 // spelling or casing takes the non-VS path in ConstructToolboxBrowsableAttribute.
-                Boolean isHostedInVS = Process.GetCurrentProcess().MainModule.ModuleName.Equals("devenv.exe");
+                Boolean isHostedInVS;
+                using (Process currentProcess = Process.GetCurrentProcess())
+                    isHostedInVS = currentProcess.MainModule.ModuleName.Equals("devenv.exe");
                 // Computed once and passed to every call below, so every type in the table gets
                 // the same form of attribute (behavior enum or plain Yes/No).
                 Boolean vsSupportsToolboxBrowsableBehavior = ToolboxBrowsableBehaviorType != null;

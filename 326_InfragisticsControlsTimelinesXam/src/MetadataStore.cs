@@ -97,7 +97,9 @@ namespace Infragistics.Controls.Timelines.XamTimelineDesign
                 // The check is an exact, case-sensitive comparison of the main module name, run on
                 // every read of this property. A host whose process has another name takes the
                 // non-IDE branches.
-                bool isVS = Process.GetCurrentProcess().MainModule.ModuleName.Equals("devenv.exe");
+                bool isVS;
+                using (Process currentProcess = Process.GetCurrentProcess())
+                    isVS = currentProcess.MainModule.ModuleName.Equals("devenv.exe");
                 // The reflection lookup runs once, in the static initializer. This only reads its
                 // result.
                 bool supportsToolboxBrowsableBehavior = MetadataStore.ToolboxBrowsableBehaviorType != null;

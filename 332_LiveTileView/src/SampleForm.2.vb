@@ -91,6 +91,7 @@ Namespace LiveTileView
 
                 ' Remove the PictureBox control.
                 Me.PanelCenter.ClientArea.Controls.RemoveByKey("pictureBox")
+                Me._pictureBox.Dispose()
 
                 ' Set Visible to true property of UltraLiveTileView control.
                 Me.ultraLiveTileView1.Visible = True

@@ -161,12 +161,14 @@ Partial Public Class SampleForm
         }
 
         ' multiple images
-        For Each imgName As String In {"NYC-1", "NYC-2", "NYC-3", "NYC-4"}
-            _image = GetImage(imgName)
-            ' _imagesForPictureBox must already exist. Each call to SlideShow appends the four
-            ' images again and adds another picture box.
-            _imagesForPictureBox.Add(_image)
-        Next imgName
+        ' _imagesForPictureBox must already exist. The four images are loaded on the first call
+        ' only; the back button disposes each picture box.
+        If _imagesForPictureBox.Count = 0 Then
+            For Each imgName As String In {"NYC-1", "NYC-2", "NYC-3", "NYC-4"}
+                _image = GetImage(imgName)
+                _imagesForPictureBox.Add(_image)
+            Next imgName
+        End If
 
         PanelCenter.ClientArea.Controls.Add(_pictureBox)
 
@@ -175,13 +177,13 @@ Partial Public Class SampleForm
         gbxGroupOptions.Enabled = False
         gbxTileOptions.Enabled = False
 
-        _timer = New DispatcherTimer
+        ' The timer and its handler are made once and restarted by each call.
+        If _timer Is Nothing Then
+            _timer = New DispatcherTimer
+            AddHandler _timer.Tick, AddressOf TimerTick
+        End If
         ' A zero interval makes the first Tick run as soon as the dispatcher processes it.
         _timer.Interval = TimeSpan.FromSeconds(0)
-
-        ' Each call creates a new timer with its own handler. Any earlier timer keeps running
-        ' unless stopped elsewhere.
-        AddHandler _timer.Tick, AddressOf TimerTick
         _timer.Start()
     End Sub
 

@@ -16,7 +16,10 @@ namespace RadialMenuDemo
             // A missing theme resource yields null; the app then starts with default styling
             // instead of failing.
             if (stream != null)
+            {
                 StyleManager.Load(stream);
+                stream.Dispose();
+            }
 
             Application.EnableVisualStyles();
             Application.SetCompatibleTextRenderingDefault(false);

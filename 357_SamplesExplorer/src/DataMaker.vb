@@ -51,6 +51,7 @@ Public Class DataMaker
     'Create the orders table
     Private Shared Sub CreateOrdersTable()
         tblOrd = New DataTable("orders")
+        ordIDs.Clear()
         Dim col As New DataColumn("ordID", GetType(Int32))
         tblOrd.Columns.Add(col)
         tblOrd.PrimaryKey = New DataColumn() {col}
@@ -95,8 +96,8 @@ Public Class DataMaker
         Get
             Dim id As Int32 = -1
             ' -1 is only a sentinel to enter the loop. rnd.Next(9999) yields 0 to 9998, and
-            ' redrawing on a hit in ordIDs keeps IDs unique. ordIDs is shared and never cleared,
-            ' so IDs stay unique across every rebuild in the process.
+            ' redrawing on a hit in ordIDs keeps IDs unique. ordIDs is cleared when the orders
+            ' table is rebuilt, so IDs stay unique within one table.
             While id = -1 Or ordIDs.Contains(id)
                 id = rnd.Next(9999)
             End While

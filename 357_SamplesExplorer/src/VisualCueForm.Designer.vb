@@ -9,6 +9,7 @@ Partial Public Class VisualCueForm
             If components IsNot Nothing Then
                 components.Dispose()
             End If
+            timer.Dispose()
         End If
         MyBase.Dispose(disposing)
     End Sub

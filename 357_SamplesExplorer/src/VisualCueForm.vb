@@ -80,7 +80,7 @@ Partial Public Class VisualCueForm
             ' Each tick removes 0.1 opacity, so a tenth of the duration per tick fades the form
             ' out in about ten ticks. For example, a duration of 2000 gives a 200 ms interval and
             ' about 2 seconds in all.
-            Me.timer.Interval = CInt(duration / 10)
+            Me.timer.Interval = Math.Max(1, CInt(duration / 10))
             Me.timer.Enabled = True
         End If
 
@@ -102,6 +102,7 @@ Partial Public Class VisualCueForm
     Private Sub OnTimerTick(ByVal sender As Object, ByVal e As EventArgs)
         Me.Opacity -= 0.1
         If Me.Opacity <= 0 Then
+            Me.timer.Enabled = False
             Me.Close()
         End If
     End Sub

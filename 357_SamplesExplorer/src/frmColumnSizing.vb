@@ -255,8 +255,8 @@ Public Class frmColumnSizing
         ' only change the width if we are increasing or if
         ' we aren't decreasing it to less than 1.
         '
-        If Math.Abs(delta) > Me.m_clsColumnResizingInfo.InitialWidth And delta < 0 Then
-            ' A drag further left than the starting width collapses the column to 1. For example,
+        If Math.Abs(delta) >= Me.m_clsColumnResizingInfo.InitialWidth And delta < 0 Then
+            ' A drag left by the starting width or more collapses the column to 1. For example,
             ' an initial width of 80 and a delta of -95 gives 1.
             Me.m_clsColumnResizingInfo.Column.Width = 1
 

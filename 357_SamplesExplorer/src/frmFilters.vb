@@ -181,10 +181,10 @@ Public Class frmFilters
 
     Private Sub OnShowArrow(ByVal sender As Object, ByVal e As EventArgs)
         If Not Me.ptArrow.IsEmpty Then
-            ' The point holds client coordinates and becomes screen coordinates here. ShowArrow
-            ' resets it before the next use.
-            Me.ptArrow = pnlBasicDrawFilterSettings.PointToScreen(Me.ptArrow)
-            Me.visualCue = New VisualCueForm(ArrowOrientation.Left, Me.ptArrow, Color.Red, 1500)
+            ' The point holds client coordinates; its screen coordinates go in a local, so a
+            ' second queued call converts the same client point.
+            Dim ptScreen As Point = pnlBasicDrawFilterSettings.PointToScreen(Me.ptArrow)
+            Me.visualCue = New VisualCueForm(ArrowOrientation.Left, ptScreen, Color.Red, 1500)
             Me.visualCue.Show()
         End If
     End Sub

@@ -116,7 +116,7 @@ Public Class Form1
             Select Case e.Button.Key
                 Case "OpenButton"
                     'open the appointment dialog
-                    UltraCalendarInfo1.DisplayAppointmentDialog(_appointment)
+                    UltraCalendarInfo1.DisplayAppointmentDialog(appointment)
                 Case "SnoozeButton"
                     'snooze for 15 minutes
                     appointment.Reminder.Snooze(SnoozeIntervalUnits.Minutes, 15)
@@ -130,7 +130,7 @@ Public Class Form1
     End Sub
 
     Private Sub UltraDesktopAlert1DesktopAlertLinkClicked(sender As Object, e As DesktopAlertLinkClickedEventArgs)
-        UltraCalendarInfo1.DisplayAppointmentDialog(_appointment)
+        UltraCalendarInfo1.DisplayAppointmentDialog(If(TryCast(e.WindowInfo.Data, Appointment), _appointment))
     End Sub
 
 #End Region

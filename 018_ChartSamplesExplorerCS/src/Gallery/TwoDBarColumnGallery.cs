@@ -56,6 +56,17 @@ namespace ChartSamplesExplorerCS.Gallery
 					components.Dispose();
 				}
 			}
+			// The pictures were loaded from files in Load, so they are this form's to dispose.
+			if (disposing)
+			{
+				foreach (Infragistics.Win.UltraWinEditors.UltraPictureBox box in new Infragistics.Win.UltraWinEditors.UltraPictureBox[] { this.ultraPictureBox1, this.ultraPictureBox2, this.ultraPictureBox3, this.ultraPictureBox4 })
+				{
+					System.Drawing.Image image = box.Image as System.Drawing.Image;
+					box.Image = null;
+					if (image != null)
+						image.Dispose();
+				}
+			}
 			base.Dispose( disposing );
 		}
 
@@ -275,7 +286,7 @@ namespace ChartSamplesExplorerCS.Gallery
 					{
 						Label l = (Label)control;
 						l.ForeColor = Color.Blue;
-						l.Font = new Font(l.Font.FontFamily,l.Font.Size,FontStyle.Underline);
+						SetLabelFont(l, new Font(l.Font.FontFamily,l.Font.Size,FontStyle.Underline));
 					}
 				}
 			}
@@ -291,7 +302,7 @@ namespace ChartSamplesExplorerCS.Gallery
 					{
 						Label l = (Label)control;
 						l.ForeColor = Color.Blue;
-						l.Font = new Font(l.Font.FontFamily,l.Font.Size,FontStyle.Underline);
+						SetLabelFont(l, new Font(l.Font.FontFamily,l.Font.Size,FontStyle.Underline));
 					}
 				}
 			}
@@ -316,7 +327,7 @@ namespace ChartSamplesExplorerCS.Gallery
 						l.ForeColor = Color.Black;
 						// Building the font without a style gives Regular, which drops the
 						// underline added on enter.
-						l.Font = new Font(l.Font.FontFamily,l.Font.Size);
+						SetLabelFont(l, new Font(l.Font.FontFamily,l.Font.Size));
 					}
 				}
 			}
@@ -332,11 +343,20 @@ namespace ChartSamplesExplorerCS.Gallery
 					{
 						Label l = (Label)control;
 						l.ForeColor = Color.Black;
-						l.Font = new Font(l.Font.FontFamily,l.Font.Size);
+						SetLabelFont(l, new Font(l.Font.FontFamily,l.Font.Size));
 					}
 				}
 			}
 		}
+		private static void SetLabelFont(Label label, Font font)
+		{
+			Font oldFont = label.Font;
+			label.Font = font;
+			// A label without its own font shows its parent's, which is not this label's to dispose.
+			if (!object.ReferenceEquals(oldFont, label.Parent.Font))
+				oldFont.Dispose();
+		}
+
 		private void picturepanel_Click(object sender, System.EventArgs e)
 		{
 			Infragistics.Win.UltraWinEditors.UltraPictureBox picbox = null;

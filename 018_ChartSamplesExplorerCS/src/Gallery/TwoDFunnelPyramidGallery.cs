@@ -61,6 +61,17 @@ namespace ChartSamplesExplorerCS.Gallery
                     components.Dispose();
                 }
 			}
+			// The pictures were loaded from files in Load, so they are this form's to dispose.
+			if (disposing)
+			{
+				foreach (Infragistics.Win.UltraWinEditors.UltraPictureBox box in new Infragistics.Win.UltraWinEditors.UltraPictureBox[] { this.ultraPictureBox2, this.ultraPictureBox3 })
+				{
+					System.Drawing.Image image = box.Image as System.Drawing.Image;
+					box.Image = null;
+					if (image != null)
+						image.Dispose();
+				}
+			}
 			base.Dispose( disposing );
 		}
 
@@ -208,7 +219,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label l = (Label)C;
                         l.ForeColor = Color.Blue;
-                        l.Font = new Font(l.Font.FontFamily, l.Font.Size, FontStyle.Underline);
+                        SetLabelFont(l, new Font(l.Font.FontFamily, l.Font.Size, FontStyle.Underline));
                     }
                 }
             }
@@ -226,7 +237,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label l = (Label)C;
                         l.ForeColor = Color.Blue;
-                        l.Font = new Font(l.Font.FontFamily, l.Font.Size, FontStyle.Underline);
+                        SetLabelFont(l, new Font(l.Font.FontFamily, l.Font.Size, FontStyle.Underline));
                     }
                 }
             }
@@ -256,7 +267,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label l = (Label)C;
                         l.ForeColor = Color.Black;
-                        l.Font = new Font(l.Font.FontFamily, l.Font.Size);
+                        SetLabelFont(l, new Font(l.Font.FontFamily, l.Font.Size));
                     }
                 }
             }
@@ -274,12 +285,21 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label l = (Label)C;
                         l.ForeColor = Color.Black;
-                        l.Font = new Font(l.Font.FontFamily, l.Font.Size);
+                        SetLabelFont(l, new Font(l.Font.FontFamily, l.Font.Size));
                     }
                 }
             }
         }
         #endregion
+
+        private static void SetLabelFont(Label label, Font font)
+        {
+            Font oldFont = label.Font;
+            label.Font = font;
+            // A label without its own font shows its parent's, which is not this label's to dispose.
+            if (!object.ReferenceEquals(oldFont, label.Parent.Font))
+                oldFont.Dispose();
+        }
 
         #region picturepanel_Click
         /// <summary>

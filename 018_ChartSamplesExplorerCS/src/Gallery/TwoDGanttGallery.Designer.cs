@@ -17,6 +17,17 @@ namespace ChartSamplesExplorerCS.Gallery
 			{
 				components.Dispose();
 			}
+			// The pictures were loaded from files in Load, so they are this form's to dispose.
+			if (disposing)
+			{
+				foreach (Infragistics.Win.UltraWinEditors.UltraPictureBox box in new Infragistics.Win.UltraWinEditors.UltraPictureBox[] { this.ultraPictureBox1 })
+				{
+					System.Drawing.Image image = box.Image as System.Drawing.Image;
+					box.Image = null;
+					if (image != null)
+						image.Dispose();
+				}
+			}
 			base.Dispose(disposing);
 		}
 

@@ -31,7 +31,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label label = (Label)c;
                         label.ForeColor = Color.Blue;
-                        label.Font = new Font(label.Font.FontFamily, label.Font.Size, FontStyle.Underline);
+                        SetLabelFont(label, new Font(label.Font.FontFamily, label.Font.Size, FontStyle.Underline));
                     }
                 }
             }
@@ -45,7 +45,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label label = (Label)c;
                         label.ForeColor = Color.Blue;
-                        label.Font = new Font(label.Font.FontFamily, label.Font.Size, FontStyle.Underline);
+                        SetLabelFont(label, new Font(label.Font.FontFamily, label.Font.Size, FontStyle.Underline));
                     }
                 }
             }
@@ -64,7 +64,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label label = (Label)c;
                         label.ForeColor = Color.Black;
-                        label.Font = new Font(label.Font.FontFamily, label.Font.Size);
+                        SetLabelFont(label, new Font(label.Font.FontFamily, label.Font.Size));
                     }
                 }
             }
@@ -78,10 +78,19 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label label = (Label)c;
                         label.ForeColor = Color.Black;
-                        label.Font = new Font(label.Font.FontFamily, label.Font.Size);
+                        SetLabelFont(label, new Font(label.Font.FontFamily, label.Font.Size));
                     }
                 }
             }
+        }
+
+        private static void SetLabelFont(Label label, Font font)
+        {
+            Font oldFont = label.Font;
+            label.Font = font;
+            // A label without its own font shows its parent's, which is not this label's to dispose.
+            if (!object.ReferenceEquals(oldFont, label.Parent.Font))
+                oldFont.Dispose();
         }
 
         private void picturepanel_Click(object sender, EventArgs e)

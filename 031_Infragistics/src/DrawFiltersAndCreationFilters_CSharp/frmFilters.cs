@@ -633,10 +633,10 @@ namespace DrawFiltersAndCreationFilters_CSharp
 				return;
 
 			// convert the coordinates of the point to screen coordinates
-			this.ptArrow = ctrlContainingItemToPointAt.PointToScreen(ptArrow);
+			Point ptScreen = ctrlContainingItemToPointAt.PointToScreen(ptArrow);
 
 			// pop up the visual cue
-			this.visualCue = new VisualCueForm(this.orientation, this.ptArrow, this.arrowColor, 1500);
+			this.visualCue = new VisualCueForm(this.orientation, ptScreen, this.arrowColor, 1500);
 
 			this.visualCue.Show();
 		}      

@@ -21,6 +21,7 @@ namespace ActivityIndicatorDemo
             if (stream != null)
             {
                 StyleManager.Load(stream);
+                stream.Dispose();
             }
 
             #endregion StyleLibrary

@@ -128,11 +128,10 @@ namespace DrawFiltersAndCreationFilters_CSharp
         {
             if (!this.ptArrow.IsEmpty && !this.arrowColor.IsEmpty && this.ctrlContainingItemToPointAt != null)
             {
-                // Converts ptArrow in place from the container's client coordinates to screen
-                // coordinates, so ptArrow must be set in client coordinates again before each
-                // queued call.
-                this.ptArrow = this.ctrlContainingItemToPointAt.PointToScreen(this.ptArrow);
-                this.visualCue = new VisualCueForm(this.orientation, this.ptArrow, this.arrowColor, 1500);
+                // Converts ptArrow from the container's client coordinates to screen coordinates
+                // in a local, so ptArrow stays in client coordinates for a second queued call.
+                Point ptScreen = this.ctrlContainingItemToPointAt.PointToScreen(this.ptArrow);
+                this.visualCue = new VisualCueForm(this.orientation, ptScreen, this.arrowColor, 1500);
                 this.visualCue.Show();
             }
         }

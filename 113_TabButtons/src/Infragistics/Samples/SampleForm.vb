@@ -51,7 +51,7 @@ Namespace Infragistics.Samples
         ''' <param name="e">An EventArgs that contains the event data.</param>		
         Private Sub Form1Load(ByVal sender As Object, ByVal e As EventArgs)
             InitializeForm()
-            ' Creates 9 tabs, not 10, because CreateTabs loops from 1 to tabCount - 1.
+            ' Creates 10 tabs.
             CreateTabs(10)
 
             ' LoadEnumsIntoCombo sets SelectedIndex to 0, which already fires the attached
@@ -217,9 +217,9 @@ Namespace Infragistics.Samples
         ''' Creates specified Tabs
         ''' </summary>
         Public Sub CreateTabs(ByVal tabCount As Integer)
-            ' Produces tabCount - 1 tabs (10 gives Tab1..Tab9). With tabCount of 1 or less, no
+            ' Produces tabCount tabs (10 gives Tab1..Tab10). With tabCount of 0 or less, no
             ' tabs are added.
-            For i As Integer = 1 To tabCount - 1
+            For i As Integer = 1 To tabCount
                 ' The key is "Tab" plus the number in invariant digits. The caption is the
                 ' resource text, a space, and the number.
                 Me.ultraTabControl1.Tabs.Add("Tab" & i.ToString(System.Globalization.CultureInfo.InvariantCulture), My.Resources.Resources.Tab & " " & i)
