@@ -135,11 +135,28 @@ namespace InfragisticsWinSamples006.Tests
 
             typeof(UltraToolbarsManager).GetMethod("ClickTool", Instance).Invoke(manager, new object[] { manager.Tools["note"] });
 
-            // Both owners' helpers take the shared menu's clicks, so each adds the note for its own owner.
+            // Both owners' helpers take the shared menu's clicks; only the helper of the window's owner acts.
             Note note = appointment.CalendarInfo.Notes.Single(n => n.Owner.Key == "Bill");
             Assert.Equal(appointment.Subject, note.Description);
             Assert.Equal(appointment.StartDateTime, note.Date);
             Assert.False(alert.IsOpen(window));
+        }
+
+        [Fact]
+        public void Issue228ANoteFromBillsAlert_IsAddedOnceForBill()
+        {
+            UltraDesktopAlert alert = this.AlertOf("Bill");
+            UltraDesktopAlertWindowInfo window = OpenWindows(alert).Single();
+            var appointment = (Appointment)window.Data;
+            Raise(alert, "OnDropDownButtonClicked", new DropDownButtonClickedEventArgs(window, new Rectangle(100, 50, 16, 16)));
+            foreach (ToolStripDropDown menu in Application.OpenForms.Cast<Form>().SelectMany(f => f.OwnedForms).OfType<ToolStripDropDown>())
+                menu.Close();
+            UltraToolbarsManager manager = this.form.Components.Components.OfType<UltraToolbarsManager>().Single();
+
+            typeof(UltraToolbarsManager).GetMethod("ClickTool", Instance).Invoke(manager, new object[] { manager.Tools["note"] });
+
+            Assert.Equal("Bill", appointment.CalendarInfo.Notes.Single().Owner.Key);
+            Assert.Null(manager.Tools["popupMenuTool"].Tag);
         }
 
         [Fact]

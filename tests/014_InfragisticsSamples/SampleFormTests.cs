@@ -43,7 +43,7 @@ namespace InfragisticsSamples014.Tests
                 Assert.Equal(3, chart.Axes.Count);
 
                 Assert.Equal("$1,235", Label(prices.YAxis, 1234.56));
-                Assert.Equal("$2 K", Label(indicator.YAxis, 0.00000000000002));
+                Assert.Equal("$2 K", Label(indicator.YAxis, 2000));
             }
             finally
             {

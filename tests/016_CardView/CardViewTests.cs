@@ -91,6 +91,16 @@ namespace CardView.Tests
         }
 
         [Fact]
+        public void Issue228UncheckingTheCheckedBandBox_ShowsTheOtherBandAsCards()
+        {
+            this.Find<UltraCheckEditor>("chkBand0").Checked = false;
+
+            Assert.True(this.Find<UltraCheckEditor>("chkBand1").Checked);
+            Assert.True(this.Grid.DisplayLayout.Bands[1].CardView);
+            Assert.False(this.Grid.DisplayLayout.Bands[0].CardView);
+        }
+
+        [Fact]
         public void CardScrollingCheckBox_TogglesTheCardScrollbars()
         {
             UltraGridBand band = this.Grid.DisplayLayout.Bands[0];

@@ -167,6 +167,15 @@ namespace ColumnSizing.Tests
             Assert.Equal("Windows8-DarkGray-Green", combo.SelectedItem.DisplayText);
             Assert.Equal("Windows8-DarkGray-Green", this.Grid.StyleLibraryName);
         }
+
+        [Fact]
+        public void Issue228TypingANameNoLibraryHas_InTheStyleLibraryCombo_KeepsTheLibrary()
+        {
+            UltraComboEditor combo = this.Find<UltraComboEditor>("cmbAppStyleLibrary");
+            combo.Text = "Windows";
+            Assert.Null(combo.SelectedItem);
+            Assert.Equal("Windows8-DarkGray-Green", this.Grid.StyleLibraryName);
+        }
     }
 
     public class ProgramTests

@@ -67,8 +67,8 @@ namespace DisplayDataError.Tests
             this.Grid.DataSource = table;
 
             DataRow row = DataRowOf(this.Grid.Rows[2]);
-            Assert.Equal(global::DisplayDataError.Properties.Resources.CellError, row.RowError);
-            Assert.Equal(global::DisplayDataError.Properties.Resources.RowError, row.GetColumnError("Processor"));
+            Assert.Equal(global::DisplayDataError.Properties.Resources.RowError, row.RowError);
+            Assert.Equal(global::DisplayDataError.Properties.Resources.CellError, row.GetColumnError("Processor"));
             Assert.False(DataRowOf(this.Grid.Rows[1]).HasErrors);
         }
 

@@ -70,6 +70,15 @@ namespace Infragistics030.Tests
         }
 
         [Fact]
+        public void Issue228VisualCue_WithADurationUnderTenMilliseconds_Shows()
+        {
+            VisualCueForm cue = new VisualCueForm(ArrowOrientation.Left, new Point(300, 300), Color.Red, 5);
+            cue.Show();
+            Assert.True(cue.Visible);
+            cue.Close();
+        }
+
+        [Fact]
         public void Load_StartsTheMarqueeAndEmbedsTheButton()
         {
             ScrollingMarqueeLabelDrawFilter filter = Assert.IsType<ScrollingMarqueeLabelDrawFilter>(this.MarqueeLabel.DrawFilter);

@@ -195,7 +195,7 @@ namespace EmbeddableEditors.Tests
             string mask;
             MaskMode dataMode, displayMode, clipMode;
 
-            Assert.False(owner.GetMaskInfo(NodeFor("RequiredDate"), out mask, out dataMode, out displayMode, out clipMode));
+            Assert.True(owner.GetMaskInfo(NodeFor("RequiredDate"), out mask, out dataMode, out displayMode, out clipMode));
             Assert.Equal(Properties.Resources.RequiredDateMask + Properties.Resources.DateFormat, mask);
             Assert.Equal(MaskMode.Raw, dataMode);
             Assert.Equal(MaskMode.IncludeLiterals, displayMode);
@@ -231,14 +231,14 @@ namespace EmbeddableEditors.Tests
         }
 
         [Fact]
-        public void DefaultOwnerWithMaskInfo_ReportsItsMaskSettingsButNoMask()
+        public void DefaultOwnerWithMaskInfo_ReportsItsMaskSettings()
         {
             CustomDefaultOwnerWithMaskInfo owner = new CustomDefaultOwnerWithMaskInfo { MaskInput = "###", MaskDisplayStyle = MaskMode.IncludeBoth };
             string mask;
             MaskMode dataMode, displayMode, clipMode;
             char prompt;
 
-            Assert.False(owner.GetMaskInfo(null, out mask, out dataMode, out displayMode, out clipMode));
+            Assert.True(owner.GetMaskInfo(null, out mask, out dataMode, out displayMode, out clipMode));
             Assert.Equal("###", mask);
             Assert.Equal(MaskMode.IncludeBoth, displayMode);
             Assert.Equal(MaskMode.Raw, clipMode);

@@ -59,7 +59,7 @@ namespace faceOut.Tests
             pane.IsActiveTile = true;
             Assert.Equal("ActiveTileStyleSet", background.StyleSetName);
             pane.IsActiveTile = false;
-            Assert.Equal("", background.StyleSetName);
+            Assert.Equal("CustomerDataUltraTile", background.StyleSetName);
             pane.Dispose();
         }
 

@@ -193,6 +193,20 @@ namespace File_Editor_CS.Tests
         }
 
         [Fact]
+        public void Issue228WideningWhileShorter_KeepsTheDrawingBelow()
+        {
+            Size size = this.board.ClientSize;
+            int y = this.board.PictureBox1.Height - 10;
+            this.Stroke(MouseButtons.Left, new Point(10, y), new Point(60, y));
+
+            this.board.ClientSize = new Size(size.Width + 100, size.Height - 40);
+            Application.DoEvents();
+
+            Assert.True(this.Buffer.Height > y);
+            Assert.Equal(Color.Black.ToArgb(), this.Buffer.GetPixel(35, y).ToArgb());
+        }
+
+        [Fact]
         public void GrowingTheBoard_KeepsTheDrawing()
         {
             this.Stroke(MouseButtons.Left, new Point(10, 20), new Point(60, 20));

@@ -19,5 +19,12 @@ namespace Infragistics.Samples.Tests
             Assert.Equal("Thu", data[7].Label);
             Assert.Equal(87, data[5].temperatureHigh);
         }
+
+        [Fact]
+        public void Issue228Averages_AreTheMeanOfHighAndLow()
+        {
+            foreach (WeatherDataItem day in new WeatherData())
+                Assert.Equal((day.temperatureHigh + day.temperatureLow) / 2, day.averageTemperature);
+        }
     }
 }

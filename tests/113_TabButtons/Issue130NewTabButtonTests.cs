@@ -17,13 +17,13 @@ namespace TabButtons.Tests
             {
                 form.Show();
                 var tabs = TabButtonsTests.Find<UltraTabControl>(form, "ultraTabControl1");
-                // Tab10 to Tab14: the tabs and the new tab button overflow the row from Tab12 on.
+                // Tab11 to Tab15: the tabs and the new tab button overflow the row.
                 for (int i = 0; i < 5; i++)
                     TabButtonsTests.ClickNewTabButton(tabs);
-                Assert.Equal(14, tabs.Tabs.Count);
-                UltraTab added = tabs.Tabs[13];
+                Assert.Equal(15, tabs.Tabs.Count);
+                UltraTab added = tabs.Tabs[14];
                 Assert.Same(added, tabs.SelectedTab);
-                Assert.Equal("Tab14", added.Text);
+                Assert.Equal("Tab15", added.Text);
                 // The new tab is scrolled into view: shown whole, its caption and padding.
                 var layout = (IEnumerable)typeof(UltraTabControlBase).GetMethod("GetHeaderLayout", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(tabs, null);
                 object shown = layout.Cast<object>().Single(item => item.GetType().GetField("Tab").GetValue(item) == added);

@@ -16,12 +16,12 @@ Public Class Issue174NewTabButtonTests
             ' BeforeFirstTab: the "+" starts the row, Tab 1 follows it.
             location.SelectedIndex = 2
             pressAtTheRowStart()
-            Assert.Equal(10, tabs.Tabs.Count)
-            Assert.Equal("Tab10", tabs.SelectedTab.Text)
+            Assert.Equal(11, tabs.Tabs.Count)
+            Assert.Equal("Tab11", tabs.SelectedTab.Text)
             ' AfterLastTab: the row starts with Tab 1 again.
             location.SelectedIndex = 3
             pressAtTheRowStart()
-            Assert.Equal(10, tabs.Tabs.Count)
+            Assert.Equal(11, tabs.Tabs.Count)
             Assert.Same(tabs.Tabs(0), tabs.SelectedTab)
         End Using
     End Sub

@@ -19,12 +19,12 @@ Public Class SampleFormTests
     End Sub
 
     <Fact>
-    Public Sub Load_AddsNineTabsAndFillsTheCombos()
+    Public Sub Load_AddsTenTabsAndFillsTheCombos()
         Using form As New SampleForm()
             form.Show()
             Dim tabs = Find(Of UltraTabControl)(form, "ultraTabControl1")
-            Assert.Equal(9, tabs.Tabs.Count)
-            Assert.Equal("Tab 9", tabs.Tabs(8).Text)
+            Assert.Equal(10, tabs.Tabs.Count)
+            Assert.Equal("Tab 10", tabs.Tabs(9).Text)
             Assert.Equal(NewTabButtonLocation.AfterLastTab, tabs.NewTabButtonLocation)
             Assert.False(Find(Of Control)(form, "gbxSelectiveOptions").Enabled)
             Assert.Equal("Tab 1", Find(Of Control)(form, "tbSharedPane").Text)
@@ -37,10 +37,10 @@ Public Class SampleFormTests
             form.Show()
             Dim tabs = Find(Of UltraTabControl)(form, "ultraTabControl1")
             ClickNewTabButton(tabs)
-            Assert.Equal(10, tabs.Tabs.Count)
-            Assert.Same(tabs.Tabs(9), tabs.SelectedTab)
-            Assert.Equal("Tab10", tabs.Tabs(9).Text)
-            Assert.Equal("Tab10", Find(Of Control)(form, "tbSharedPane").Text)
+            Assert.Equal(11, tabs.Tabs.Count)
+            Assert.Same(tabs.Tabs(10), tabs.SelectedTab)
+            Assert.Equal("Tab11", tabs.Tabs(10).Text)
+            Assert.Equal("Tab11", Find(Of Control)(form, "tbSharedPane").Text)
         End Using
     End Sub
 

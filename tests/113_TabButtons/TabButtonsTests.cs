@@ -42,14 +42,14 @@ namespace TabButtons.Tests
         }
 
         [Fact]
-        public void Load_AddsNineTabsAndFillsTheCombos()
+        public void Load_AddsTenTabsAndFillsTheCombos()
         {
             using (var form = new TabButtons())
             {
                 form.Show();
                 var tabs = Find<UltraTabControl>(form, "ultraTabControl1");
-                Assert.Equal(9, tabs.Tabs.Count);
-                Assert.Equal("Tab 9", tabs.Tabs[8].Text);
+                Assert.Equal(10, tabs.Tabs.Count);
+                Assert.Equal("Tab 10", tabs.Tabs[9].Text);
                 Assert.Equal(NewTabButtonLocation.AfterLastTab, tabs.NewTabButtonLocation);
                 Assert.Equal(4, Find<UltraComboEditor>(form, "cmbNewTabBtnLocation").Items.Count);
                 Assert.Equal(TabScrollButtons.Default, tabs.ScrollButtons);
@@ -66,10 +66,10 @@ namespace TabButtons.Tests
                 form.Show();
                 var tabs = Find<UltraTabControl>(form, "ultraTabControl1");
                 ClickNewTabButton(tabs);
-                Assert.Equal(10, tabs.Tabs.Count);
-                Assert.Equal("Tab10", tabs.Tabs[9].Text);
-                Assert.Same(tabs.Tabs[9], tabs.SelectedTab);
-                Assert.Equal("Tab10", Find<Control>(form, "tbSharedPane").Text);
+                Assert.Equal(11, tabs.Tabs.Count);
+                Assert.Equal("Tab11", tabs.Tabs[10].Text);
+                Assert.Same(tabs.Tabs[10], tabs.SelectedTab);
+                Assert.Equal("Tab11", Find<Control>(form, "tbSharedPane").Text);
             }
         }
 

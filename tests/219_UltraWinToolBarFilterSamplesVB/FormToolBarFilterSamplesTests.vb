@@ -37,7 +37,7 @@ Public Class FormToolBarFilterSamplesTests
         End Get
     End Property
 
-    ''' <summary>Waits for the 2 second cue shown after Load, during which the draw check boxes ignore changes.</summary>
+    ''' <summary>Waits for the 2 second cue shown after Load, during which the draw check boxes start no cue of their own.</summary>
     Private Sub WaitForInitialCue()
         Dim limit = DateTime.Now.AddSeconds(10)
         While GetType(FormToolBarFilterSamples).GetField("cueTimer", Instance).GetValue(form) IsNot Nothing AndAlso DateTime.Now < limit
@@ -73,9 +73,9 @@ Public Class FormToolBarFilterSamplesTests
         Application.DoEvents()
         DrawSample.Refresh()
         Assert.NotEmpty(filter.ToolSeparatorRectangles)
-        ' While the cue for the separators is pending, a change is ignored.
+        ' While the cue for the separators is pending, a change is still applied.
         check.Checked = False
-        Assert.Same(filter, DrawSample.ToolBarsManager.DrawFilter)
+        Assert.Null(DrawSample.ToolBarsManager.DrawFilter)
         WaitForInitialCue()
         check.Checked = True
         WaitForInitialCue()

@@ -213,6 +213,29 @@ public class MainFormTests
 	}
 
 	[Fact]
+	public void Issue228ClosingWithADocumentOpen_ReopensItAtTheNextStart()
+	{
+		string file = Path.Combine(Path.GetTempPath(), "hi287-reopen.rtf");
+		using (RichTextBox box = new RichTextBox { Text = "Again" })
+			box.SaveFile(file, RichTextBoxStreamType.RichText);
+		Run((form, manager) =>
+		{
+			Call(form, "OpenDocument", file);
+			form.Close();
+			MainForm again = new MainForm();
+			try
+			{
+				again.Show();
+				Assert.Equal(file, again.MdiChildren.OfType<RTFDocumentForm>().Single().fullFileName);
+			}
+			finally
+			{
+				again.Dispose();
+			}
+		});
+	}
+
+	[Fact]
 	public void Closing_SavesTheLayouts_WhichTheNextStartLoads()
 	{
 		string file = Path.Combine(Path.GetTempPath(), "hi287-layout.rtf");

@@ -194,7 +194,8 @@ public class FilterRulesTests
 		};
 		Assert.Equal(Color.AntiqueWhite, colour(20));
 		Assert.Equal(Color.Bisque, colour(4));
-		Assert.Equal(Color.AntiqueWhite, colour(34));
+		Assert.Equal(Color.AntiqueWhite, colour(33));
+		Assert.Equal(Color.Bisque, colour(34));
 	}
 
 	[Fact]

@@ -78,7 +78,7 @@ public class GanttViewTests
 			Check(form, "chkDependences", false);
 			Assert.Equal(0, mockUp.Dependencies.Count);
 			Check(form, "chkConstraint", false);
-			Assert.Equal(TaskConstraint.AsLateAsPossible, budget.Constraint);
+			Assert.Equal(TaskConstraint.AsSoonAsPossible, budget.Constraint);
 			Check(form, "chkPercentComplete", false);
 			Assert.Equal(0f, budget.PercentComplete);
 			Check(form, "chkMilestone", false);

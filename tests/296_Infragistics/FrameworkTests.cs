@@ -83,6 +83,21 @@ namespace Infragistics.Extension.Tests
         }
 
         [Fact]
+        public void Issue228GetDoubleReadsPointDecimalsInAnyCulture()
+        {
+            var culture = System.Threading.Thread.CurrentThread.CurrentCulture;
+            System.Threading.Thread.CurrentThread.CurrentCulture = new System.Globalization.CultureInfo("de-DE");
+            try
+            {
+                Assert.Equal(2.5, "2.5".GetDouble());
+            }
+            finally
+            {
+                System.Threading.Thread.CurrentThread.CurrentCulture = culture;
+            }
+        }
+
+        [Fact]
         public void XElementAndEnumHelpers_FollowTheirRules()
         {
             Assert.True(new XElement("a", "1").GetBool());

@@ -48,6 +48,17 @@ namespace LogicalDayCS.Tests
         }
 
         [Fact]
+        public void Issue228LaunchDialog_StartsWithOkDisabled()
+        {
+            bool okEnabled = true;
+            Func<frmOptions> shown = CloseWhenShown<frmOptions>(f => { okEnabled = Field<Button>(f, "cmdOk").Enabled; f.Close(); });
+            using (frmOptions options = new frmOptions())
+                options.LaunchDialog(true, false, "Changed", true);
+            Assert.NotNull(shown());
+            Assert.False(okEnabled);
+        }
+
+        [Fact]
         public void CheckBoxes_EnableOk_AndTheMessageBoxFollowsDisplayMessage()
         {
             frmOptions options = new frmOptions();

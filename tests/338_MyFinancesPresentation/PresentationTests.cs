@@ -263,5 +263,15 @@ namespace MyFinances.Tests
                 view.Dispose();
             }
         }
+
+        [Fact]
+        public void Issue228PlaceholderMessageFillsOnlyTheAreaBelowTheDivider()
+        {
+            using (PlaceholderView view = new PlaceholderView { Size = new Size(300, 200) })
+            {
+                view.PerformLayout();
+                Assert.Equal(new Rectangle(0, 8, 300, 192), view.Controls.OfType<UltraLabel>().Single().Bounds);
+            }
+        }
     }
 }

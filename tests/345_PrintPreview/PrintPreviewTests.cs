@@ -150,5 +150,15 @@ namespace PrintPreview.Tests
                 Assert.Equal(PrintRange.AllPages, InitializePrint(form).PrintDocument.PrinterSettings.PrintRange);
             });
         }
+
+        [Fact]
+        public void Issue228PrintedPagesHaveTheTitleAsHeader()
+        {
+            Run(form =>
+            {
+                Field<UltraTextEditor>(form, "txtTitle").Text = "Cars for sale";
+                Assert.Equal("Cars for sale", InitializePrint(form).DefaultLogicalPageLayoutInfo.PageHeader);
+            });
+        }
     }
 }

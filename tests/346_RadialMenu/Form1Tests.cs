@@ -167,4 +167,13 @@ public class Form1Tests : IDisposable
         Assert.Equal("Select some text and use the radial menu to format it.", Editor.Text);
         Assert.NotNull(Menu.CenterTool);
     }
+
+    [Fact]
+    public void Issue228FontSizeGaugeFollowsTheSelectedText()
+    {
+        Editor.SelectAll();
+        Editor.SelectionFont = new Font(Editor.Font.FontFamily, 20f);
+        form.EvaluateFontSize();
+        Assert.Equal(20, ((RadialMenuNumericGaugeTool)Tool("Font Size").Tools[0]).Value);
+    }
 }

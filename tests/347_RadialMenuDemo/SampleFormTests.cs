@@ -129,4 +129,14 @@ public class SampleFormTests : IDisposable
         Assert.Equal("Select some text and use the radial menu to format it.", Editor.Text);
         Assert.NotNull(Menu.CenterTool);
     }
+
+    [Fact]
+    public void Issue228SelectingSizedText_MovesTheGaugeToItsSize()
+    {
+        Editor.SelectAll();
+        Editor.SelectionFont = new Font(Editor.SelectionFont.FontFamily, 16.5f);
+        Editor.Select(0, 1);
+        Assert.Equal(16, ((RadialMenuNumericGaugeTool)Tool("Font Size").Tools[0]).Value);
+        Assert.Equal(16.5f, Editor.SelectionFont.Size);
+    }
 }

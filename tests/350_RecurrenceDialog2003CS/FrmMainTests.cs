@@ -67,5 +67,28 @@ namespace RecurrenceDialog2003_CS.Tests
                 form.Close();
             }
         }
+
+        [Fact]
+        public void Issue228RemovingTheRecurrenceFromAnOccurrence_EndsTheSeries()
+        {
+            frmMain form = new frmMain();
+            try
+            {
+                form.Show();
+                UltraCalendarInfo info = (UltraCalendarInfo)typeof(frmMain).GetField("ultraCalendarInfo1", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(form);
+                Appointment appointment = info.Appointments.Add(DateTime.Today.AddHours(9), DateTime.Today.AddHours(10), "Standup");
+                EditRecurrence(info, appointment, d => Find<RadioButton>(d, "daily").Checked = true, "Save");
+                DateTime today = DateTime.Today;
+                Appointment occurrence = Shown(info, today, today.AddDays(3))[1];
+
+                EditRecurrence(info, occurrence, d => { }, "RemoveRecurrence");
+                Assert.Null(appointment.Recurrence);
+                Assert.Equal(new[] { appointment }, Shown(info, today, today.AddDays(3)));
+            }
+            finally
+            {
+                form.Close();
+            }
+        }
     }
 }

@@ -171,4 +171,12 @@ public class MainDialogTests : IDisposable
         tabs.ContextMenuStrip.Items.Cast<ToolStripItem>().Single(i => i.Text == "Minimize the Ribbon").PerformClick();
         Assert.True(Manager.Ribbon.IsMinimized);
     }
+
+    [Fact]
+    public void Issue228TypedTextInTheQatCombo_LeavesTheLocation()
+    {
+        QuickAccessToolbarLocation before = Manager.Ribbon.QuickAccessToolbar.Location;
+        Field<UltraComboEditor>("cboQatPosition").Text = "Somewhere";
+        Assert.Equal(before, Manager.Ribbon.QuickAccessToolbar.Location);
+    }
 }

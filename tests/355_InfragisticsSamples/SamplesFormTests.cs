@@ -50,7 +50,7 @@ public class SamplesFormTests : IDisposable
         UltraTrackBar trackBar = Field<UltraTrackBar>("ultraTrackBar1");
         trackBar.Value = 75;
         Assert.Equal(7.5, Field<ValueOverlay>("editableValueOverlay").Value);
-        Assert.Equal("Editable7.5", Tree.Nodes["Editable"].Text);
+        Assert.Equal("Editable 7.5", Tree.Nodes["Editable"].Text);
     }
 
     [Fact]
@@ -60,7 +60,7 @@ public class SamplesFormTests : IDisposable
         Tree.Paint += (sender, e) => painted = Tree.Nodes["Editable"].Text;
         Field<UltraTrackBar>("ultraTrackBar1").Value = 26;
         Application.DoEvents();
-        Assert.Equal("Editable2.6", painted);
+        Assert.Equal("Editable 2.6", painted);
     }
 
     [Fact]

@@ -77,7 +77,7 @@ public class SaveLoadLayoutTests : IDisposable
     public void NoneAfterResizeAllColumns_KeepsTheFittedWidths_WhenTheGridWidens()
     {
         Func<int> priceRight = () => { Grid.Refresh(); return Band.Columns["Price"].Header.GetUIElement().Rect.Right; };
-        // The combo opens on None while InitializeLayout fits the columns: the user picks ResizeAllColumns, then None.
+        // The combo opens on ResizeAllColumns, as InitializeLayout fits the columns: the user picks it, then None.
         Field<UltraComboEditor>("cmbAutoSizeColumns").Value = AutoFitStyle.ResizeAllColumns;
         int right = priceRight();
         Field<UltraComboEditor>("cmbAutoSizeColumns").Value = AutoFitStyle.None;
@@ -146,5 +146,13 @@ public class SaveLoadLayoutTests : IDisposable
         Field<UltraButton>("btnLoad").PerformClick();
         Assert.True(Band.CardView);
         Assert.True(Field<UltraCheckEditor>("chkCardView").Checked);
+    }
+
+    [Fact]
+    public void Issue228AutoFitCombo_ShowsTheFittedGrid_AndNoneTurnsFittingOff()
+    {
+        Assert.Equal(AutoFitStyle.ResizeAllColumns, Field<UltraComboEditor>("cmbAutoSizeColumns").Value);
+        Field<UltraComboEditor>("cmbAutoSizeColumns").Value = AutoFitStyle.None;
+        Assert.Equal(AutoFitStyle.None, Grid.DisplayLayout.AutoFitStyle);
     }
 }

@@ -50,7 +50,7 @@ namespace FilterSamples.Tests
             get { return Part<UCToolbarsManagerSample>(form, "ucToolbarsManagerDraw"); }
         }
 
-        /// <summary>Waits for the cue timer (the 2 second one after Load), during which the draw check boxes ignore changes.</summary>
+        /// <summary>Waits for the cue timer (the 2 second one after Load), during which the draw check boxes start no cue of their own.</summary>
         private void WaitForCue()
         {
             DateTime limit = DateTime.Now.AddSeconds(10);
@@ -86,9 +86,9 @@ namespace FilterSamples.Tests
             CheckBox check = Part<CheckBox>(form, "checkBoxToolSeparatorDrawFilter");
             check.Checked = true;
             ToolSeparatorDrawFilter filter = Assert.IsType<ToolSeparatorDrawFilter>(DrawSample.ToolBarsManager.DrawFilter);
-            // While the cue for the separators is pending, a change is ignored.
+            // While the cue for the separators is pending, a change is still applied.
             check.Checked = false;
-            Assert.Same(filter, DrawSample.ToolBarsManager.DrawFilter);
+            Assert.Null(DrawSample.ToolBarsManager.DrawFilter);
             WaitForCue();
             check.Checked = true;
             WaitForCue();
@@ -163,6 +163,20 @@ namespace FilterSamples.Tests
             Assert.Empty(sample.ListBoxDisplay.Items);
 
             // Leaving the tab hides the list, its button and the panel again.
+            SelectTab("tabControlCreation", "creationBasic");
+            Assert.False(sample.ListBoxVisible);
+            Assert.False(sample.PopupMenuPanelVisible);
+        }
+
+        [Fact]
+        public void Issue228LeavingPopupMenuTab_HidesItsListWithCuesOff()
+        {
+            WaitForCue();
+            Part<CheckBox>(form, "checkBoxShowVisualCuesDraw").Checked = false;
+            SelectTab("tabControlMain", "creationFilters");
+            SelectTab("tabControlCreation", "creationPopupMenu");
+            UCToolbarsManagerSample sample = form.UserControlToolBarManagerCreation;
+            Assert.True(sample.ListBoxVisible);
             SelectTab("tabControlCreation", "creationBasic");
             Assert.False(sample.ListBoxVisible);
             Assert.False(sample.PopupMenuPanelVisible);

@@ -34,6 +34,14 @@ namespace UltraGanttViewPrintDemo_CS.Tests
             this.form.Close();
         }
 
+        [Fact]
+        public void Issue228ThirdChildTask_HasItsOwnerAsResource()
+        {
+            Task root = this.Part<UltraCalendarInfo>("ultraCalendarInfo1").Tasks.Single();
+            Owner owner = Assert.Single(root.Tasks[0].Tasks[2].Resources);
+            Assert.Equal("Kathey", owner.Key);
+        }
+
         private T Part<T>(string name)
         {
             return (T)typeof(frmGanttViewPrintDemo).GetField(name, Instance).GetValue(this.form);

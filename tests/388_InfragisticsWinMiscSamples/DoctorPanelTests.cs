@@ -58,6 +58,14 @@ public class DoctorPanelTests
     }
 
     [Fact]
+    public void Issue228EveryDoctorGetsAppointments()
+    {
+        var data = new MedicalData();
+        Assert.NotEmpty(data.MedicalAppointments);
+        Assert.All(data.Doctors, d => Assert.NotEmpty(d.MedicalAppointments));
+    }
+
+    [Fact]
     public void People_HaveTheirTitleInTheirNameAndASilhouette()
     {
         var data = new MedicalData();

@@ -123,6 +123,22 @@ namespace UltraWinSchedule_Outlook_CS.Tests
         }
 
         [Fact]
+        public void Issue228MonthButton_CountsTheWeeksFromAMondayStart()
+        {
+            WithForm(form =>
+            {
+                UltraCalendarInfo info = Info(form);
+                info.FirstDayOfWeek = FirstDayOfWeek.Monday;
+                info.ActiveDay = info.GetDay(new DateTime(2025, 6, 12), true);
+
+                ClickTool(form, "Month");
+
+                // June 2025 starts on a Sunday: 6 days before it in a Monday week, so 6 week rows.
+                Assert.Equal(6, Get<UltraMonthViewSingle>(form, "ultraMonthViewSingle1").VisibleWeeks);
+            });
+        }
+
+        [Fact]
         public void MonthButton_SelectsTheMonthAndSizesTheMonthView()
         {
             WithForm(form =>

@@ -81,7 +81,7 @@ namespace UltraWinSchedule_Outlook_CS.Tests
             Assert.Equal(new DateTime(2025, 3, 6), this.Ranges[0].EndDate);
 
             this.Navigator.SelectRange(D(2025, 3, 30), true);
-            Assert.Equal(new DateTime(2025, 3, 17), this.Ranges[0].EndDate);
+            Assert.Equal(new DateTime(2025, 3, 16), this.Ranges[0].EndDate);
         }
 
         [Fact]

@@ -199,12 +199,12 @@ namespace Infragistics.Stubs.Tests
 		}
 
 		[Fact]
-		public void CreateReportXml_WritesUserInfoOnlyWithEmailCompanyOrAdditionalInfo()
+		public void CreateReportXml_WritesUserInfoOnlyWithUserDetails()
 		{
 			Exception e = Thrown("bad state");
 
 			XmlDocument withoutContact = new XmlDocument();
-			withoutContact.LoadXml(ExceptionManager.CreateReportXml(e, "", "", "", "", "Ann", "K-1"));
+			withoutContact.LoadXml(ExceptionManager.CreateReportXml(e, "", "", "", "", "", ""));
 			XmlDocument withEmail = new XmlDocument();
 			withEmail.LoadXml(ExceptionManager.CreateReportXml(e, "", "ann@acme.example", "", "", "Ann", "K-1"));
 
@@ -213,6 +213,9 @@ namespace Infragistics.Stubs.Tests
 			Assert.Equal("bad state", root["ExceptionInfo"]["Message"].InnerText);
 			Assert.Null(root["UserInfo"]);
 			Assert.Equal("Ann", withEmail.DocumentElement["UserInfo"]["UserName"].InnerText);
+			XmlDocument withNameAndKey = new XmlDocument();
+			withNameAndKey.LoadXml(ExceptionManager.CreateReportXml(e, "", "", "", "", "Ann", "K-1"));
+			Assert.Equal("K-1", withNameAndKey.DocumentElement["UserInfo"]["ProductKey"].InnerText);
 		}
 
 		[Fact]

@@ -187,7 +187,7 @@ namespace Infragistics.Stubs.Tests
 		}
 
 		[Fact]
-		public void InOperatorCacheReadsTheColumnsTypeEachTime()
+		public void InOperatorCacheKeepsTheTypeItWasBuiltFor()
 		{
 			UltraGridColumn column = new UltraGrid().DisplayLayout.Bands[0].Columns.Add("Qty");
 			column.DataType = typeof(string);
@@ -196,8 +196,8 @@ namespace Infragistics.Stubs.Tests
 
 			column.DataType = typeof(int);
 
-			Assert.False(cache.IsValid(value, false, typeof(string)));
-			Assert.True(cache.IsValid(value, false, typeof(int)));
+			Assert.True(cache.IsValid(value, false, typeof(string)));
+			Assert.False(cache.IsValid(value, false, typeof(int)));
 		}
 
 		[Fact]

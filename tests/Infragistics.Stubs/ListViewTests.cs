@@ -380,6 +380,17 @@ namespace Infragistics.Stubs.Tests
 		}
 
 		[Fact]
+		public void Issue228ScrolledHeadersMoveLeftByTheScroll()
+		{
+			UltraListView listView = DetailsView(0);
+			listView.ScrollManager.ScrollPosition = new Point(250, 0);
+
+			UIElement area = listView.UIElement.GetDescendant(typeof(UltraListViewColumnHeaderAreaUIElement));
+
+			Assert.Equal(-50, area.ChildElements[0].Rect.X);
+		}
+
+		[Fact]
 		public void ItemContainerStacksItemsUnderTheHeaderAndDirtiesOnlyShownOnes()
 		{
 			UltraListView listView = DetailsView(3);

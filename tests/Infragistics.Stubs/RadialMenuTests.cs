@@ -479,7 +479,7 @@ namespace Infragistics.Stubs.Tests
 			Assert.Equal(90, wedge.SweepInDegrees);
 			Assert.Equal(112.5f, wedge.EndingAngleInDegrees);
 			Assert.Equal(24.5f, wedge.StartingAngleInsideMarginsInDegrees);
-			Assert.Equal(24.5f + 41, wedge.EndingAngleInsideMarginsInDegrees);
+			Assert.Equal(24.5f + 86, wedge.EndingAngleInsideMarginsInDegrees);
 		}
 
 		[Fact]

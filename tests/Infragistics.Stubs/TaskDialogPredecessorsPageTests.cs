@@ -211,6 +211,34 @@ namespace Infragistics.Stubs.Tests
 		}
 
 		[Fact]
+		public void Issue228RefusedSaveKeepsThePredecessors()
+		{
+			this.c.Tasks.Add(new Task { Name = "C1", RowNumber = 6, Project = this.project, CalendarInfo = this.calendar });
+			TaskDialogPredecessorsPage page = this.Open();
+			UltraGrid grid = Grid(page);
+			grid.ActiveCell = grid.Rows.Single().Cells["Task Dependency Type"];
+			grid.ActiveCell.Value = TaskDependencyType.FinishToFinish;
+
+			Exception exception;
+			Assert.False(page.UpdateTask(out exception));
+			Assert.Equal(new[] { this.a }, this.c.Dependencies.Select(x => x.Predecessor));
+		}
+
+		[Fact]
+		public void Issue228EnteringAnExistingPredecessorKeepsIt()
+		{
+			TaskDialogPredecessorsPage page = this.Open();
+			UltraGrid grid = Grid(page);
+			UltraGridRow row = AddRow(grid);
+			grid.ActiveCell = row.Cells["Row Number"];
+			row.Cells["Row Number"].Value = 1;
+
+			grid.ActiveCell = row.Cells["Task Name"];
+
+			Assert.Equal(new[] { this.a }, this.c.Dependencies.Select(x => x.Predecessor));
+		}
+
+		[Fact]
 		public void TextThatIsNoRowNumber_GetsThePagesMessageInsteadOfTheGridsError()
 		{
 			TaskDialogPredecessorsPage page = this.Open();

@@ -134,9 +134,10 @@ namespace Infragistics.Stubs.Tests
 			column.Text = "A much longer caption";
 			Assert.Equal(first, metrics.DefaultHeaderSize);
 			metrics.DirtyHeaderTextSize();
-			Assert.Equal(new Size(-1, -1), metrics.DefaultHeaderSize);
+			Size longer = metrics.DefaultHeaderSize;
+			Assert.True(longer.Width > first.Width);
 			column.Control.Font = new Font(column.Control.Font.FontFamily, 12f);
-			Assert.True(metrics.DefaultHeaderSize.Width > first.Width);
+			Assert.True(metrics.DefaultHeaderSize.Width > longer.Width);
 		}
 
 		[Fact]
@@ -191,6 +192,13 @@ namespace Infragistics.Stubs.Tests
 		{
 			Assert.Equal(10, HeaderMetrics.GetMinimumColumnWidth(new UltraTree()));
 			Assert.Equal(10, HeaderMetrics.GetMinimumColumnWidth(null));
+		}
+
+		[Fact]
+		public void Issue228AColumnWithoutATreeMeasuresTextWithoutThrowing()
+		{
+			AppearanceData appData = new AppearanceData();
+			Assert.Equal(Size.Empty, new UltraTreeNodeColumn("Loose").Metrics.MeasureString("Wj", ref appData, 0, false));
 		}
 	}
 }
