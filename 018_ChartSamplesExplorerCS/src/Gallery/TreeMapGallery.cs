@@ -50,13 +50,7 @@ namespace ChartSamplesExplorerCS.Gallery
             // The pictures were loaded from files in Load, so they are this form's to dispose.
             if (disposing)
             {
-                foreach (Infragistics.Win.UltraWinEditors.UltraPictureBox box in new Infragistics.Win.UltraWinEditors.UltraPictureBox[] { this.ultraPictureBox3, this.ultraPictureBox4, this.ultraPictureBox5 })
-                {
-                    System.Drawing.Image image = box.Image as System.Drawing.Image;
-                    box.Image = null;
-                    if (image != null)
-                        image.Dispose();
-                }
+                GalleryControls.DisposeImages(this.ultraPictureBox3, this.ultraPictureBox4, this.ultraPictureBox5);
             }
             base.Dispose(disposing);
         }
@@ -231,7 +225,7 @@ namespace ChartSamplesExplorerCS.Gallery
                         _lbl.ForeColor = Color.Blue;
                         // A new Font replaces the old one on every hover, and its style is only
                         // Underline, so any bold or italic is dropped.
-                        SetLabelFont(_lbl, FontStyle.Underline);
+                        GalleryControls.SetLabelFont(_lbl, FontStyle.Underline);
                     }
                 }
             }
@@ -249,7 +243,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label _lbl = (Label)_c;
                         _lbl.ForeColor = Color.Blue;
-                        SetLabelFont(_lbl, FontStyle.Underline);
+                        GalleryControls.SetLabelFont(_lbl, FontStyle.Underline);
                     }
                 }
             }
@@ -274,7 +268,7 @@ namespace ChartSamplesExplorerCS.Gallery
                         _lbl.ForeColor = Color.Black;
                         // A regular style clears the hover
                         // underline.
-                        SetLabelFont(_lbl, FontStyle.Regular);
+                        GalleryControls.SetLabelFont(_lbl, FontStyle.Regular);
                     }
                 }
             }
@@ -292,19 +286,9 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label _lbl = (Label)_c;
                         _lbl.ForeColor = Color.Black;
-                        SetLabelFont(_lbl, FontStyle.Regular);
+                        GalleryControls.SetLabelFont(_lbl, FontStyle.Regular);
                     }
                 }
-            }
-        }
-
-        private static void SetLabelFont(Label lbl, FontStyle style)
-        {
-            Font _old = lbl.Font;
-            lbl.Font = new Font(_old.FontFamily, _old.Size, style);
-            if (lbl.Parent == null || !ReferenceEquals(_old, lbl.Parent.Font))
-            {
-                _old.Dispose();
             }
         }
 

@@ -59,13 +59,7 @@ namespace ChartSamplesExplorerCS.Gallery
 			// The pictures were loaded from files in Load, so they are this form's to dispose.
 			if (disposing)
 			{
-				foreach (Infragistics.Win.UltraWinEditors.UltraPictureBox box in new Infragistics.Win.UltraWinEditors.UltraPictureBox[] { this.ultraPictureBox1, this.ultraPictureBox2, this.ultraPictureBox3, this.ultraPictureBox4 })
-				{
-					System.Drawing.Image image = box.Image as System.Drawing.Image;
-					box.Image = null;
-					if (image != null)
-						image.Dispose();
-				}
+				GalleryControls.DisposeImages(this.ultraPictureBox1, this.ultraPictureBox2, this.ultraPictureBox3, this.ultraPictureBox4);
 			}
 			base.Dispose( disposing );
 		}
@@ -286,7 +280,7 @@ namespace ChartSamplesExplorerCS.Gallery
 					{
 						Label l = (Label)control;
 						l.ForeColor = Color.Blue;
-						SetLabelFont(l, new Font(l.Font.FontFamily,l.Font.Size,FontStyle.Underline));
+						GalleryControls.SetLabelFont(l, FontStyle.Underline);
 					}
 				}
 			}
@@ -302,7 +296,7 @@ namespace ChartSamplesExplorerCS.Gallery
 					{
 						Label l = (Label)control;
 						l.ForeColor = Color.Blue;
-						SetLabelFont(l, new Font(l.Font.FontFamily,l.Font.Size,FontStyle.Underline));
+						GalleryControls.SetLabelFont(l, FontStyle.Underline);
 					}
 				}
 			}
@@ -327,7 +321,7 @@ namespace ChartSamplesExplorerCS.Gallery
 						l.ForeColor = Color.Black;
 						// Building the font without a style gives Regular, which drops the
 						// underline added on enter.
-						SetLabelFont(l, new Font(l.Font.FontFamily,l.Font.Size));
+						GalleryControls.SetLabelFont(l, FontStyle.Regular);
 					}
 				}
 			}
@@ -343,18 +337,10 @@ namespace ChartSamplesExplorerCS.Gallery
 					{
 						Label l = (Label)control;
 						l.ForeColor = Color.Black;
-						SetLabelFont(l, new Font(l.Font.FontFamily,l.Font.Size));
+						GalleryControls.SetLabelFont(l, FontStyle.Regular);
 					}
 				}
 			}
-		}
-		private static void SetLabelFont(Label label, Font font)
-		{
-			Font oldFont = label.Font;
-			label.Font = font;
-			// A label without its own font shows its parent's, which is not this label's to dispose.
-			if (!object.ReferenceEquals(oldFont, label.Parent.Font))
-				oldFont.Dispose();
 		}
 
 		private void picturepanel_Click(object sender, System.EventArgs e)

@@ -50,14 +50,7 @@ namespace ChartSamplesExplorerCS.Gallery
 				{
 					components.Dispose();
 				}
-				if (this.ultraPictureBox1.Image is Image)
-				{
-					((Image)this.ultraPictureBox1.Image).Dispose();
-				}
-				if (this.ultraPictureBox2.Image is Image)
-				{
-					((Image)this.ultraPictureBox2.Image).Dispose();
-				}
+				GalleryControls.DisposeImages(this.ultraPictureBox1, this.ultraPictureBox2);
 			}
 			base.Dispose( disposing );
 		}
@@ -187,7 +180,7 @@ namespace ChartSamplesExplorerCS.Gallery
 					{
 						Label l = (Label)control;
 						l.ForeColor = Color.Blue;
-						SetLabelFont(l, new Font(l.Font.FontFamily,l.Font.Size,FontStyle.Underline));
+						GalleryControls.SetLabelFont(l, FontStyle.Underline);
 					}
 				}
 			}
@@ -203,7 +196,7 @@ namespace ChartSamplesExplorerCS.Gallery
 					{
 						Label l = (Label)control;
 						l.ForeColor = Color.Blue;
-						SetLabelFont(l, new Font(l.Font.FontFamily,l.Font.Size,FontStyle.Underline));
+						GalleryControls.SetLabelFont(l, FontStyle.Underline);
 					}
 				}
 			}
@@ -228,7 +221,7 @@ namespace ChartSamplesExplorerCS.Gallery
 						l.ForeColor = Color.Black;
 						// Omitting the style gives a Regular font, removing the underline set in
 						// MouseEnter.
-						SetLabelFont(l, new Font(l.Font.FontFamily,l.Font.Size));
+						GalleryControls.SetLabelFont(l, FontStyle.Regular);
 					}
 				}
 			}
@@ -244,7 +237,7 @@ namespace ChartSamplesExplorerCS.Gallery
 					{
 						Label l = (Label)control;
 						l.ForeColor = Color.Black;
-						SetLabelFont(l, new Font(l.Font.FontFamily,l.Font.Size));
+						GalleryControls.SetLabelFont(l, FontStyle.Regular);
 					}
 				}
 			}
@@ -281,17 +274,6 @@ namespace ChartSamplesExplorerCS.Gallery
 				{
 					MessageBox.Show(this,ex.Message);
 				}
-			}
-		}
-
-		private static void SetLabelFont(Label l, Font font)
-		{
-			Font old = l.Font;
-			l.Font = font;
-			// A label without its own font shows its parent's, which is not ours to dispose.
-			if (!object.ReferenceEquals(old, l.Parent.Font))
-			{
-				old.Dispose();
 			}
 		}
 

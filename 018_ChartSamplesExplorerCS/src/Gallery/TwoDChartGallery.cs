@@ -76,13 +76,7 @@ namespace ChartSamplesExplorerCS.Gallery
 			// The pictures were loaded from files in Load, so they are this form's to dispose.
 			if (disposing)
 			{
-				foreach (Infragistics.Win.UltraWinEditors.UltraPictureBox box in new Infragistics.Win.UltraWinEditors.UltraPictureBox[] { this.ultraPictureBox1, this.ultraPictureBox2, this.ultraPictureBox3, this.ultraPictureBox4, this.ultraPictureBox5, this.ultraPictureBox6, this.ultraPictureBox7, this.ultraPictureBox8, this.ultraPictureBox9, this.ultraPictureBox10, this.ultraPictureBox11 })
-				{
-					System.Drawing.Image image = box.Image as System.Drawing.Image;
-					box.Image = null;
-					if (image != null)
-						image.Dispose();
-				}
+				GalleryControls.DisposeImages(this.ultraPictureBox1, this.ultraPictureBox2, this.ultraPictureBox3, this.ultraPictureBox4, this.ultraPictureBox5, this.ultraPictureBox6, this.ultraPictureBox7, this.ultraPictureBox8, this.ultraPictureBox9, this.ultraPictureBox10, this.ultraPictureBox11);
 			}
 			base.Dispose( disposing );
 		}
@@ -577,7 +571,7 @@ namespace ChartSamplesExplorerCS.Gallery
 					if( c is Label )
 					{
 						((Label)c).ForeColor = Color.Blue;
-						SetLabelFont( (Label)c, FontStyle.Underline );
+						GalleryControls.SetLabelFont( (Label)c, FontStyle.Underline );
 					}
 				}
 			}
@@ -596,7 +590,7 @@ namespace ChartSamplesExplorerCS.Gallery
 					if( c is Label )
 					{
 						((Label)c).ForeColor = Color.Blue;
-						SetLabelFont( (Label)c, FontStyle.Underline );
+						GalleryControls.SetLabelFont( (Label)c, FontStyle.Underline );
 					}
 				}
 			}
@@ -618,7 +612,7 @@ namespace ChartSamplesExplorerCS.Gallery
 					if( c is Label )
 					{
 						((Label)c).ForeColor = Color.Black;
-						SetLabelFont( (Label)c, FontStyle.Regular );
+						GalleryControls.SetLabelFont( (Label)c, FontStyle.Regular );
 					}
 				}
 			}
@@ -635,19 +629,9 @@ namespace ChartSamplesExplorerCS.Gallery
 					if( c is Label )
 					{
 						((Label)c).ForeColor = Color.Black;
-						SetLabelFont( (Label)c, FontStyle.Regular );
+						GalleryControls.SetLabelFont( (Label)c, FontStyle.Regular );
 					}
 				}
-			}
-		}
-
-		private void SetLabelFont( Label label, FontStyle style )
-		{
-			Font oldFont = label.Font;
-			label.Font = new Font( oldFont.FontFamily, oldFont.Size, style );
-			if( label.Parent == null || oldFont != label.Parent.Font )
-			{
-				oldFont.Dispose();
 			}
 		}
 

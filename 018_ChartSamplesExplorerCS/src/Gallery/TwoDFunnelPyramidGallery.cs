@@ -64,13 +64,7 @@ namespace ChartSamplesExplorerCS.Gallery
 			// The pictures were loaded from files in Load, so they are this form's to dispose.
 			if (disposing)
 			{
-				foreach (Infragistics.Win.UltraWinEditors.UltraPictureBox box in new Infragistics.Win.UltraWinEditors.UltraPictureBox[] { this.ultraPictureBox2, this.ultraPictureBox3 })
-				{
-					System.Drawing.Image image = box.Image as System.Drawing.Image;
-					box.Image = null;
-					if (image != null)
-						image.Dispose();
-				}
+				GalleryControls.DisposeImages(this.ultraPictureBox2, this.ultraPictureBox3);
 			}
 			base.Dispose( disposing );
 		}
@@ -219,7 +213,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label l = (Label)C;
                         l.ForeColor = Color.Blue;
-                        SetLabelFont(l, new Font(l.Font.FontFamily, l.Font.Size, FontStyle.Underline));
+                        GalleryControls.SetLabelFont(l, FontStyle.Underline);
                     }
                 }
             }
@@ -237,7 +231,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label l = (Label)C;
                         l.ForeColor = Color.Blue;
-                        SetLabelFont(l, new Font(l.Font.FontFamily, l.Font.Size, FontStyle.Underline));
+                        GalleryControls.SetLabelFont(l, FontStyle.Underline);
                     }
                 }
             }
@@ -267,7 +261,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label l = (Label)C;
                         l.ForeColor = Color.Black;
-                        SetLabelFont(l, new Font(l.Font.FontFamily, l.Font.Size));
+                        GalleryControls.SetLabelFont(l, FontStyle.Regular);
                     }
                 }
             }
@@ -285,21 +279,12 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label l = (Label)C;
                         l.ForeColor = Color.Black;
-                        SetLabelFont(l, new Font(l.Font.FontFamily, l.Font.Size));
+                        GalleryControls.SetLabelFont(l, FontStyle.Regular);
                     }
                 }
             }
         }
         #endregion
-
-        private static void SetLabelFont(Label label, Font font)
-        {
-            Font oldFont = label.Font;
-            label.Font = font;
-            // A label without its own font shows its parent's, which is not this label's to dispose.
-            if (!object.ReferenceEquals(oldFont, label.Parent.Font))
-                oldFont.Dispose();
-        }
 
         #region picturepanel_Click
         /// <summary>

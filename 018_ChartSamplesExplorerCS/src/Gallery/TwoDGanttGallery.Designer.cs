@@ -20,13 +20,7 @@ namespace ChartSamplesExplorerCS.Gallery
 			// The pictures were loaded from files in Load, so they are this form's to dispose.
 			if (disposing)
 			{
-				foreach (Infragistics.Win.UltraWinEditors.UltraPictureBox box in new Infragistics.Win.UltraWinEditors.UltraPictureBox[] { this.ultraPictureBox1 })
-				{
-					System.Drawing.Image image = box.Image as System.Drawing.Image;
-					box.Image = null;
-					if (image != null)
-						image.Dispose();
-				}
+				GalleryControls.DisposeImages(this.ultraPictureBox1);
 			}
 			base.Dispose(disposing);
 		}

@@ -31,7 +31,7 @@ namespace ChartSamplesExplorerCS.Gallery
 					{
 						Label label = (Label)c;
 						label.ForeColor = Color.Blue;
-						SetLabelFont(label, new Font(label.Font.FontFamily, label.Font.Size, FontStyle.Underline));
+						GalleryControls.SetLabelFont(label, FontStyle.Underline);
 					}
 				}
 			}
@@ -45,7 +45,7 @@ namespace ChartSamplesExplorerCS.Gallery
 					{
 						Label label = (Label)c;
 						label.ForeColor = Color.Blue;
-						SetLabelFont(label, new Font(label.Font.FontFamily, label.Font.Size, FontStyle.Underline));
+						GalleryControls.SetLabelFont(label, FontStyle.Underline);
 					}
 				}
 			}
@@ -64,7 +64,7 @@ namespace ChartSamplesExplorerCS.Gallery
 					{
 						Label label = (Label)c;
 						label.ForeColor = Color.Black;
-						SetLabelFont(label, new Font(label.Font.FontFamily, label.Font.Size));
+						GalleryControls.SetLabelFont(label, FontStyle.Regular);
 					}
 				}
 			}
@@ -78,18 +78,10 @@ namespace ChartSamplesExplorerCS.Gallery
 					{
 						Label label = (Label)c;
 						label.ForeColor = Color.Black;
-						SetLabelFont(label, new Font(label.Font.FontFamily, label.Font.Size));
+						GalleryControls.SetLabelFont(label, FontStyle.Regular);
 					}
 				}
 			}
-		}
-
-		private static void SetLabelFont(Label label, Font font)
-		{
-			Font oldFont = label.Font;
-			label.Font = font;
-			if (oldFont != label.Parent.Font)
-				oldFont.Dispose();
 		}
 
         private void picturepanel_Click(object sender, EventArgs e)

@@ -66,13 +66,7 @@ namespace ChartSamplesExplorerCS.Gallery
 			// The pictures were loaded from files in Load, so they are this form's to dispose.
 			if (disposing)
 			{
-				foreach (Infragistics.Win.UltraWinEditors.UltraPictureBox box in new Infragistics.Win.UltraWinEditors.UltraPictureBox[] { this.ultraPictureBox1, this.ultraPictureBox2, this.ultraPictureBox3 })
-				{
-					System.Drawing.Image image = box.Image as System.Drawing.Image;
-					box.Image = null;
-					if (image != null)
-						image.Dispose();
-				}
+				GalleryControls.DisposeImages(this.ultraPictureBox1, this.ultraPictureBox2, this.ultraPictureBox3);
 			}
 			base.Dispose( disposing );
 		}
@@ -257,7 +251,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label l = (Label)C;
                         l.ForeColor = Color.Blue;
-                        SetCaptionFont(l, new Font(l.Font.FontFamily, l.Font.Size, FontStyle.Underline));
+                        GalleryControls.SetLabelFont(l, FontStyle.Underline);
                     }
                 }
             }
@@ -275,7 +269,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label l = (Label)C;
                         l.ForeColor = Color.Blue;
-                        SetCaptionFont(l, new Font(l.Font.FontFamily, l.Font.Size, FontStyle.Underline));
+                        GalleryControls.SetLabelFont(l, FontStyle.Underline);
                     }
                 }
             }
@@ -305,7 +299,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label l = (Label)C;
                         l.ForeColor = Color.Black;
-                        SetCaptionFont(l, new Font(l.Font.FontFamily, l.Font.Size));
+                        GalleryControls.SetLabelFont(l, FontStyle.Regular);
                     }
                 }
             }
@@ -323,19 +317,9 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label l = (Label)C;
                         l.ForeColor = Color.Black;
-                        SetCaptionFont(l, new Font(l.Font.FontFamily, l.Font.Size));
+                        GalleryControls.SetLabelFont(l, FontStyle.Regular);
                     }
                 }
-            }
-        }
-
-        private static void SetCaptionFont(Label l, Font font)
-        {
-            Font old = l.Font;
-            l.Font = font;
-            if (!ReferenceEquals(old, Control.DefaultFont) && (l.Parent == null || !ReferenceEquals(old, l.Parent.Font)))
-            {
-                old.Dispose();
             }
         }
         #endregion

@@ -1,5 +1,4 @@
 using System;
-using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
@@ -19,19 +18,6 @@ namespace ChartSamplesExplorerCS.Gallery
         private Label label10;
         private UltraFlowLayoutManager ultraFlowLayoutManager1;
         private IContainer components;
-        private readonly Dictionary<Label, Font> hoverFonts = new Dictionary<Label, Font>();
-
-        private void SetLabelFont(Label label, FontStyle style)
-        {
-            Font old = label.Font;
-            label.Font = new Font(old.FontFamily, old.Size, style);
-            Font created;
-            if (hoverFonts.TryGetValue(label, out created) && ReferenceEquals(created, old))
-            {
-                old.Dispose();
-            }
-            hoverFonts[label] = label.Font;
-        }
 
         #region Constructor
         public TwoDScientificGallery()
@@ -49,13 +35,7 @@ namespace ChartSamplesExplorerCS.Gallery
             // The pictures were loaded from files in Load, so they are this form's to dispose.
             if (disposing)
             {
-                foreach (Infragistics.Win.UltraWinEditors.UltraPictureBox box in new Infragistics.Win.UltraWinEditors.UltraPictureBox[] { this.ultraPictureBox1 })
-                {
-                    System.Drawing.Image image = box.Image as System.Drawing.Image;
-                    box.Image = null;
-                    if (image != null)
-                        image.Dispose();
-                }
+                GalleryControls.DisposeImages(this.ultraPictureBox1);
             }
             base.Dispose(disposing);
         }
@@ -152,7 +132,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label label = (Label)c;
                         label.ForeColor = Color.Blue;
-                        SetLabelFont(label, FontStyle.Underline);
+                        GalleryControls.SetLabelFont(label, FontStyle.Underline);
                     }
                 }
             }
@@ -168,7 +148,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label label = (Label)c;
                         label.ForeColor = Color.Blue;
-                        SetLabelFont(label, FontStyle.Underline);
+                        GalleryControls.SetLabelFont(label, FontStyle.Underline);
                     }
                 }
             }
@@ -191,7 +171,7 @@ namespace ChartSamplesExplorerCS.Gallery
                         label.ForeColor = Color.Black;
                         // Leaving out the style rebuilds a regular font, which drops the underline
                         // added on hover.
-                        SetLabelFont(label, FontStyle.Regular);
+                        GalleryControls.SetLabelFont(label, FontStyle.Regular);
                     }
                 }
             }
@@ -207,7 +187,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label label = (Label)c;
                         label.ForeColor = Color.Black;
-                        SetLabelFont(label, FontStyle.Regular);
+                        GalleryControls.SetLabelFont(label, FontStyle.Regular);
                     }
                 }
 

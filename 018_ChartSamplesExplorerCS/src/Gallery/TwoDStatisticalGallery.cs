@@ -46,15 +46,7 @@ namespace ChartSamplesExplorerCS.Gallery
             }
             if (disposing)
             {
-                foreach (UltraPictureBox box in new UltraPictureBox[] { ultraPictureBox1, ultraPictureBox2, ultraPictureBox3, ultraPictureBox4 })
-                {
-                    Image image = box != null ? box.Image as Image : null;
-                    if (image != null)
-                    {
-                        box.Image = null;
-                        image.Dispose();
-                    }
-                }
+                GalleryControls.DisposeImages(ultraPictureBox1, ultraPictureBox2, ultraPictureBox3, ultraPictureBox4);
             }
             base.Dispose(disposing);
         }
@@ -263,7 +255,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label label = (Label)c;
                         label.ForeColor = Color.Blue;
-                        SetLabelFont(label, new Font(label.Font.FontFamily, label.Font.Size, FontStyle.Underline));
+                        GalleryControls.SetLabelFont(label, FontStyle.Underline);
                     }
                 }
             }
@@ -279,7 +271,7 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label label = (Label)c;
                         label.ForeColor = Color.Blue;
-                        SetLabelFont(label, new Font(label.Font.FontFamily, label.Font.Size, FontStyle.Underline));
+                        GalleryControls.SetLabelFont(label, FontStyle.Underline);
                     }
                 }
             }
@@ -304,7 +296,7 @@ namespace ChartSamplesExplorerCS.Gallery
                         label.ForeColor = Color.Black;
                         // Leaving out the style rebuilds a regular font, which removes the hover
                         // underline.
-                        SetLabelFont(label, new Font(label.Font.FontFamily, label.Font.Size));
+                        GalleryControls.SetLabelFont(label, FontStyle.Regular);
                     }
                 }
             }
@@ -320,20 +312,11 @@ namespace ChartSamplesExplorerCS.Gallery
                     {
                         Label label = (Label)c;
                         label.ForeColor = Color.Black;
-                        SetLabelFont(label, new Font(label.Font.FontFamily, label.Font.Size));
+                        GalleryControls.SetLabelFont(label, FontStyle.Regular);
                     }
                 }
 
             }
-        }
-
-        private static void SetLabelFont(Label label, Font font)
-        {
-            Font oldFont = label.Font;
-            label.Font = font;
-            // A label without its own font shows its parent's, which is not this label's to dispose.
-            if (!object.ReferenceEquals(oldFont, label.Parent.Font))
-                oldFont.Dispose();
         }
 
         private void picturepanel_Click(object sender, EventArgs e)
