@@ -127,8 +127,8 @@ namespace XamSyntaxEditorStudio_WinForms
         private void InitializeApplication()
         {
             // New sessions start with an empty C# document.
-            this.LoadEmptyDocument(this.SupportedLanguages[".cs"]);
             this.WireSyntaxEditorEventHandlers();
+            this.LoadEmptyDocument(this.SupportedLanguages[".cs"]);
         }
 
         private void InitializeEditor()
@@ -163,7 +163,12 @@ namespace XamSyntaxEditorStudio_WinForms
             if (this.HasUnsavedChanges)
             {
                 // Only Yes saves before the document below is replaced.
-                if (MessageBox.Show(string.Format(Properties.Resources.SaveChangesPrompt, GetCurrentFileName()), "XamSyntaxEditorStudio", MessageBoxButtons.YesNoCancel) == System.Windows.Forms.DialogResult.Yes)
+                var response = MessageBox.Show(string.Format(Properties.Resources.SaveChangesPrompt, GetCurrentFileName()), "XamSyntaxEditorStudio", MessageBoxButtons.YesNoCancel);
+                if (response == System.Windows.Forms.DialogResult.Cancel)
+                {
+                    return;
+                }
+                if (response == System.Windows.Forms.DialogResult.Yes)
                 {
                     if (this._currentFileIsNew)
                     {
@@ -179,6 +184,7 @@ namespace XamSyntaxEditorStudio_WinForms
                 }
             }
 
+            this._currentFilenameShort = null;
             TextDocument document = new TextDocument();
             document.Language = languageInfo.Language;
             this.SyntaxEditor.Document = document;
@@ -270,9 +276,14 @@ namespace XamSyntaxEditorStudio_WinForms
 
             if (obj.ShowDialog().Value)
             {
+                this._currentFilenameShort = obj.SafeFileName;
+                this._currentFilenameLong = obj.FileName;
+                this._currentFileInfo = new FileInfo(this._currentFilenameLong);
+                this._currentFileIsNew = false;
                 WriteCurrentDocumentContentsToFileStream(obj.OpenFile());
+                return false;
             }
-            return false;
+            return true;
         }
 
         private void OpenFile()
@@ -296,15 +307,10 @@ namespace XamSyntaxEditorStudio_WinForms
 
             if ((result.HasValue) && (result.Value))
             {
-                this._currentFilenameShort = dialog.SafeFileName;
-                this._currentFilenameLong = dialog.FileName;
-                this._currentFileInfo = new FileInfo(_currentFilenameLong);
-                this._currentFileIsNew = false;
-
                 // GetExtension keeps the leading dot, so "Program.cs" gives ".cs". A name with no
                 // extension gives an empty string, and the default comparer is case-sensitive, so
                 // ".CS" also misses and falls back to " ".
-                String extension = Path.GetExtension(this._currentFilenameShort);
+                String extension = Path.GetExtension(dialog.SafeFileName);
                 if (this.SupportedLanguages.ContainsKey(extension))
                 {
                     this._currentLanguageInfo = this.SupportedLanguages[extension];
@@ -319,14 +325,19 @@ namespace XamSyntaxEditorStudio_WinForms
                 try
                 {
                     // A read or parse failure keeps the previous document in the editor.
-                    document.Load(this._currentFileInfo.OpenRead());
+                    document.Load(new FileInfo(dialog.FileName).OpenRead());
                 }
                 catch (Exception ex)
                 {
-                    MessageBox.Show(string.Format(Properties.Resources.Error_Loading_File_Formatted, Properties.Resources.Error_Loading_File, ex.Message, this._currentFilenameLong),
+                    MessageBox.Show(string.Format(Properties.Resources.Error_Loading_File_Formatted, Properties.Resources.Error_Loading_File, ex.Message, dialog.FileName),
                         "Error Loading File", System.Windows.Forms.MessageBoxButtons.OK);
                     return;
                 }
+                this._currentFilenameShort = dialog.SafeFileName;
+                this._currentFilenameLong = dialog.FileName;
+                this._currentFileInfo = new FileInfo(_currentFilenameLong);
+                this._currentFileIsNew = false;
+
                 // Assigning the document raises DocumentChanged, which hooks the new document's
                 // events and resets the unsaved flag.
                 this.SyntaxEditor.Document = document;
