@@ -29,9 +29,10 @@ Public Partial Class SampleForm
     Private Sub SampleForm_Load(ByVal sender As Object, ByVal e As EventArgs)
 
         ' APPLY THEME
-        Dim stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' If the theme resource is not found, the form keeps its default look.
-        If stream IsNot Nothing Then StyleManager.Load(stream)
+        Using stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' If the theme resource is not found, the form keeps its default look.
+            If stream IsNot Nothing Then StyleManager.Load(stream)
+        End Using
 
         ' INITIALIZE FEATURES FORM
         InitializeForm()
