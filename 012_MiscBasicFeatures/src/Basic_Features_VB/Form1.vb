@@ -1052,7 +1052,7 @@ Namespace Basic_Features_VB
 			' controls to be placed in the group in lieu of the default 
 			' expando style 'Items' display area. Ideally this value 
 			' should be set in the OnInitializeGroup event
-			If Me.coGroupStyle.SelectedIndex = 6 Then
+			If Me.coGroupStyle.SelectedIndex = 6 AndAlso Me.ultraExplorerBar1.Groups.Count > 0 Then
 				' Groups(0) must exist here. The combo index is cast to GroupStyle, so this branch
 				' runs for the seventh name in the combo. Group 0 gets its own style here, and the
 				' control-wide style is set to the same value below.
