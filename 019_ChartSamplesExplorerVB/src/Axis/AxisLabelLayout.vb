@@ -222,12 +222,12 @@ Partial Public Class AxisLabelLayout
         Next
 
 		'Select the values used by chart
-        chart2_axisXLabelsLayoutBehavior.SelectedIndex = chart2_axisXLabelsLayoutBehavior.FindString(ultraChart1.Axis.X.Labels.Layout.Behavior.ToString())
-        chart2_axisXSeriesLabelsLayoutBehavior.SelectedIndex = chart2_axisXSeriesLabelsLayoutBehavior.FindString(ultraChart1.Axis.X.Labels.SeriesLabels.Layout.Behavior.ToString())
-        chart2_axisYLabelsLayoutBehavior.SelectedIndex = chart2_axisYLabelsLayoutBehavior.FindString(ultraChart1.Axis.Y.Labels.Layout.Behavior.ToString())
+        chart2_axisXLabelsLayoutBehavior.SelectedIndex = chart2_axisXLabelsLayoutBehavior.FindString(ultraChart3.Axis.X.Labels.Layout.Behavior.ToString())
+        chart2_axisXSeriesLabelsLayoutBehavior.SelectedIndex = chart2_axisXSeriesLabelsLayoutBehavior.FindString(ultraChart3.Axis.X.Labels.SeriesLabels.Layout.Behavior.ToString())
+        chart2_axisYLabelsLayoutBehavior.SelectedIndex = chart2_axisYLabelsLayoutBehavior.FindString(ultraChart3.Axis.Y.Labels.Layout.Behavior.ToString())
 
-        chart2_axisXExtent.Value = ultraChart1.Axis.X.Extent
-        chart2_axisYExtent.Value = ultraChart1.Axis.Y.Extent
+        chart2_axisXExtent.Value = ultraChart3.Axis.X.Extent
+        chart2_axisYExtent.Value = ultraChart3.Axis.Y.Extent
 
 		'Add custom behaviors to axis labels behavior list
         ultraChart2.Axis.X.Labels.Layout.BehaviorCollection.AddRange(GetCustomLayoutBehaviors())
@@ -254,12 +254,12 @@ Partial Public Class AxisLabelLayout
         Next
 
 		'Select the values used by chart
-		chart3_axisXLabelsLayoutBehavior.SelectedIndex = chart3_axisXLabelsLayoutBehavior.FindString(ultraChart1.Axis.X.Labels.Layout.Behavior.ToString())
-		chart3_axisXSeriesLabelsLayoutBehavior.SelectedIndex = chart3_axisXSeriesLabelsLayoutBehavior.FindString(ultraChart1.Axis.X.Labels.SeriesLabels.Layout.Behavior.ToString())
-		chart3_axisYLabelsLayoutBehavior.SelectedIndex = chart3_axisYLabelsLayoutBehavior.FindString(ultraChart1.Axis.Y.Labels.Layout.Behavior.ToString())
+		chart3_axisXLabelsLayoutBehavior.SelectedIndex = chart3_axisXLabelsLayoutBehavior.FindString(ultraChart4.Axis.X.Labels.Layout.Behavior.ToString())
+		chart3_axisXSeriesLabelsLayoutBehavior.SelectedIndex = chart3_axisXSeriesLabelsLayoutBehavior.FindString(ultraChart4.Axis.X.Labels.SeriesLabels.Layout.Behavior.ToString())
+		chart3_axisYLabelsLayoutBehavior.SelectedIndex = chart3_axisYLabelsLayoutBehavior.FindString(ultraChart4.Axis.Y.Labels.Layout.Behavior.ToString())
 
-		chart3_axisXExtent.Value = ultraChart1.Axis.X.Extent
-		chart3_axisYExtent.Value = ultraChart1.Axis.Y.Extent
+		chart3_axisXExtent.Value = ultraChart4.Axis.X.Extent
+		chart3_axisYExtent.Value = ultraChart4.Axis.Y.Extent
 
 		'Add custom behaviors to axis labels behavior list
 		ultraChart3.Axis.X.Labels.Layout.BehaviorCollection.AddRange(GetCustomLayoutBehaviors())
@@ -286,12 +286,12 @@ Partial Public Class AxisLabelLayout
         Next
 
         'Select the values used by chart
-        chart4_axisXLabelsLayoutBehavior.SelectedIndex = chart4_axisXLabelsLayoutBehavior.FindString(ultraChart1.Axis.X.Labels.Layout.Behavior.ToString())
-        chart4_axisXSeriesLabelsLayoutBehavior.SelectedIndex = chart4_axisXSeriesLabelsLayoutBehavior.FindString(ultraChart1.Axis.X.Labels.SeriesLabels.Layout.Behavior.ToString())
-        chart4_axisYLabelsLayoutBehavior.SelectedIndex = chart4_axisYLabelsLayoutBehavior.FindString(ultraChart1.Axis.Y.Labels.Layout.Behavior.ToString())
+        chart4_axisXLabelsLayoutBehavior.SelectedIndex = chart4_axisXLabelsLayoutBehavior.FindString(ultraChart2.Axis.X.Labels.Layout.Behavior.ToString())
+        chart4_axisXSeriesLabelsLayoutBehavior.SelectedIndex = chart4_axisXSeriesLabelsLayoutBehavior.FindString(ultraChart2.Axis.X.Labels.SeriesLabels.Layout.Behavior.ToString())
+        chart4_axisYLabelsLayoutBehavior.SelectedIndex = chart4_axisYLabelsLayoutBehavior.FindString(ultraChart2.Axis.Y.Labels.Layout.Behavior.ToString())
 
-        chart4_axisXExtent.Value = ultraChart1.Axis.X.Extent
-        chart4_axisYExtent.Value = ultraChart1.Axis.Y.Extent
+        chart4_axisXExtent.Value = ultraChart2.Axis.X.Extent
+        chart4_axisYExtent.Value = ultraChart2.Axis.Y.Extent
 
         'Add custom behaviors to axis labels behavior list
         ultraChart4.Axis.X.Labels.Layout.BehaviorCollection.AddRange(GetCustomLayoutBehaviors())
