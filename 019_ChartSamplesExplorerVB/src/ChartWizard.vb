@@ -33,7 +33,7 @@ Public Class ChartWizard
 
 		' Setting SelectedItem here raises SelectedIndexChanged. That sets ChartType and runs
 		' BindData while every table in dataSet11 is still empty.
-		comboBox1.SelectedItem = comboBox1.Items(comboBox1.FindString(System.Enum.GetName(GetType(Infragistics.UltraChart.Shared.Styles.ChartType), ultraChart1.AreaChart.LineDrawStyle), 0))
+		comboBox1.SelectedItem = comboBox1.Items(comboBox1.FindString(System.Enum.GetName(GetType(Infragistics.UltraChart.Shared.Styles.ChartType), ultraChart1.ChartType), 0))
 
 		' Each adapter's "Table" mapping sends its rows into its own named table in dataSet11. The
 		' tables do not depend on each other, so the fill order does not matter. All of them must
