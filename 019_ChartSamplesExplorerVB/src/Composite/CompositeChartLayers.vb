@@ -85,6 +85,7 @@ Namespace Composite
 			MoveLayer(lineLayer, lineLayerEditor.SelectedIndex)
 			MoveLayer(splineLayer, splineLayerEditor.SelectedIndex)
 			MoveLayer(splineAreaLayer, splineAreaLayerEditor.SelectedIndex)
+			ultraChart1.InvalidateLayers()
 		End Sub
 	End Class
 End Namespace
