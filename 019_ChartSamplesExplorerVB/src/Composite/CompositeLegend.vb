@@ -69,9 +69,9 @@ Public Class CompositeLegend
         Select Case legendPositionEditor.Text
             Case "Left"
                 legend.BoundsMeasureType = MeasureType.Percentage
-                ' Bounds are percentages of the chart: the legend spans x 0–34, and the chart area
+                ' Bounds are percentages of the chart: the legend spans x 0–30, and the chart area
                 ' starts at x 30.
-                legend.Bounds = New Rectangle(0, 5, 34, 20)
+                legend.Bounds = New Rectangle(0, 5, 30, 20)
 
                 ' chart area appears to the right of the legend
                 ultraChart1.CompositeChart.ChartAreas(0).BoundsMeasureType = MeasureType.Percentage
