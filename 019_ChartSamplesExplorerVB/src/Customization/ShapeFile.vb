@@ -263,12 +263,13 @@ Namespace Customization
 
             ' read the file
             Dim r As New StreamReader(filename)
-
-            ' Deserialize it
-            f = CType(Load(r), ShapeFile)
-
-            ' close the reader
-            r.Close()
+            Try
+                ' Deserialize it
+                f = CType(Load(r), ShapeFile)
+            Finally
+                ' close the reader
+                r.Close()
+            End Try
 
             ' Return it
             Return f
