@@ -8,7 +8,7 @@ Namespace Gallery.Area
 	   ''' Disposes of the resources (other than memory) used by the <see cref="T:System.Windows.Forms.Form"></see>.
 	   ''' </summary>
 	   ''' <param name="disposing">true to release both managed and unmanaged resources; false to release only unmanaged resources.</param>
-	   Protected Overloads Sub Dispose(disposing As Boolean)
+	   Protected Overrides Sub Dispose(disposing As Boolean)
 
 		  If disposing Then
 
