@@ -29,6 +29,15 @@ Public Class BarColumn3D
         ultraChart2.BackgroundImage = System.Drawing.Image.FromFile((Config.ImagePath + "/chart_gray_bg.jpg"))
     End Sub
 
+    Private Sub BarColumn3D_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        Dim bg1 As System.Drawing.Image = ultraChart1.BackgroundImage
+        Dim bg2 As System.Drawing.Image = ultraChart2.BackgroundImage
+        ultraChart1.BackgroundImage = Nothing
+        ultraChart2.BackgroundImage = Nothing
+        If bg1 IsNot Nothing Then bg1.Dispose()
+        If bg2 IsNot Nothing Then bg2.Dispose()
+    End Sub
+
 
 #Region "Layout Logic (no need to alter)"
     Private Sub BarColumn3D_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
@@ -39,7 +48,7 @@ Public Class BarColumn3D
 
         ' "/" divides as Double and the result is rounded into the Integer, so Width 801 with
         ' margins of 10 gives 400.5 - 20 = 380.5, stored as 380.
-        size = Me.Width / 2 - Config.LeftMargin - Config.RightMargin
+        size = Me.ClientSize.Width / 2 - Config.LeftMargin - Config.RightMargin
 
         ' '' ***NOTE: ChartType group margins are only for visual spacing ''*** 
         '                                                                  '' 
