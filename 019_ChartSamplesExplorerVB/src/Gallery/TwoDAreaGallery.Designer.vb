@@ -2,7 +2,7 @@ Namespace Gallery
 	Partial Class TwoDAreaGallery
 		Inherits System.Windows.Forms.Form
 
-		Protected Sub Dispose(disposing As Boolean)
+		Protected Overrides Sub Dispose(disposing As Boolean)
 			If disposing AndAlso (Not components Is Nothing) Then
 				components.Dispose()
 			End If
