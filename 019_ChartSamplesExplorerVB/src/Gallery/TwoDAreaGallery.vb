@@ -9,6 +9,15 @@ Namespace Gallery
 			InitializeComponent()
 		End Sub
 
+		Private ReadOnly createdFonts As New System.Collections.Generic.List(Of Font)
+
+		Private Sub SetLabelFont(lbl As Label, style As FontStyle)
+			Dim oldFont As Font = lbl.Font
+			lbl.Font = New Font(oldFont.FontFamily, oldFont.Size, style)
+			If createdFonts.RemoveAll(Function(f) f Is oldFont) > 0 Then oldFont.Dispose()
+			createdFonts.Add(lbl.Font)
+		End Sub
+
 		Private Sub picturepanel_MouseEnter(sender As Object, e As EventArgs) Handles ultraPictureBox2.MouseEnter, label1.MouseEnter, ultraPictureBox3.MouseEnter, label2.MouseEnter, ultraPictureBox4.MouseEnter, label3.MouseEnter, ultraPictureBox5.MouseEnter, label4.MouseEnter
 			Cursor = Cursors.Hand
 			' Exact type match, so a subclass of either control is ignored. The sender's parent
@@ -23,7 +32,7 @@ Namespace Gallery
 						DirectCast(ctl, Label).ForeColor = Color.Blue
 						' Only the style is replaced, so the family and size of the designer font
 						' are kept.
-						DirectCast(ctl, Label).Font = New Font(DirectCast(ctl, Label).Font.FontFamily, DirectCast(ctl, Label).Font.Size, FontStyle.Underline)
+						SetLabelFont(DirectCast(ctl, Label), FontStyle.Underline)
 
 					End If
 				Next
@@ -37,7 +46,7 @@ Namespace Gallery
 					End If
 					If ctl.[GetType]() Is GetType(Label) Then
 						DirectCast(ctl, Label).ForeColor = Color.Blue
-						DirectCast(ctl, Label).Font = New Font(DirectCast(ctl, Label).Font.FontFamily, DirectCast(ctl, Label).Font.Size, FontStyle.Underline)
+						SetLabelFont(DirectCast(ctl, Label), FontStyle.Underline)
 
 					End If
 				Next
@@ -56,7 +65,7 @@ Namespace Gallery
 						DirectCast(ctl, Label).ForeColor = Color.Black
 						' A Font built without a style is Regular, which drops the underline set
 						' on enter.
-						DirectCast(ctl, Label).Font = New Font(DirectCast(ctl, Label).Font.FontFamily, DirectCast(ctl, Label).Font.Size)
+						SetLabelFont(DirectCast(ctl, Label), FontStyle.Regular)
 					End If
 				Next
 			End If
@@ -68,7 +77,7 @@ Namespace Gallery
 					End If
 					If ctl.[GetType]() Is GetType(Label) Then
 						DirectCast(ctl, Label).ForeColor = Color.Black
-						DirectCast(ctl, Label).Font = New Font(DirectCast(ctl, Label).Font.FontFamily, DirectCast(ctl, Label).Font.Size)
+						SetLabelFont(DirectCast(ctl, Label), FontStyle.Regular)
 
 					End If
 				Next
