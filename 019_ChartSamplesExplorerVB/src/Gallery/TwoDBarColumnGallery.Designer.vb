@@ -2,7 +2,7 @@ Namespace Gallery
 Partial Class TwoDBarColumnGallery
 	Inherits System.Windows.Forms.Form
 
-	Protected Overloads Sub Dispose(ByVal disposing As Boolean)
+	Protected Overrides Sub Dispose(ByVal disposing As Boolean)
 		If disposing AndAlso components IsNot Nothing Then
 			components.Dispose()
 		End If
