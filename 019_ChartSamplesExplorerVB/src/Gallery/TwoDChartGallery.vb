@@ -25,7 +25,9 @@ Namespace Gallery
 						label.ForeColor = Color.Blue
 						' A new Font is built because Font objects cannot be changed; only the
 						' style becomes Underline, and family and size stay the same.
+						Dim oldFont As Font = label.Font
 						label.Font = New Font(label.Font.FontFamily, label.Font.Size, System.Drawing.FontStyle.Underline)
+						If oldFont IsNot picturepanel.Font Then oldFont.Dispose()
 					End If
 				Next
 			End If
@@ -38,7 +40,9 @@ Namespace Gallery
 					If TypeOf ctrl Is Label Then
 						Dim label As Label = CType(ctrl, Label)
 						label.ForeColor = Color.Blue
+						Dim oldFont As Font = label.Font
 						label.Font = New Font(label.Font.FontFamily, label.Font.Size, System.Drawing.FontStyle.Underline)
+						If oldFont IsNot picturepanel.Font Then oldFont.Dispose()
 					End If
 				Next
 			End If
@@ -57,7 +61,9 @@ Namespace Gallery
 						label.ForeColor = Color.Black
 						' Leaving out the style argument gives a Regular font, which removes the
 						' underline added on enter.
+						Dim oldFont As Font = label.Font
 						label.Font = New Font(label.Font.FontFamily, label.Font.Size)
+						If oldFont IsNot picturepanel.Font Then oldFont.Dispose()
 					End If
 				Next
 			End If
@@ -70,7 +76,9 @@ Namespace Gallery
 					If TypeOf ctrl Is Label Then
 						Dim label As Label = CType(ctrl, Label)
 						label.ForeColor = Color.Black
+						Dim oldFont As Font = label.Font
 						label.Font = New Font(label.Font.FontFamily, label.Font.Size)
+						If oldFont IsNot picturepanel.Font Then oldFont.Dispose()
 					End If
 				Next
 			End If
