@@ -3,7 +3,7 @@ Partial Class TwoDFinancialGallery
     Inherits System.Windows.Forms.Form
 
     'Overrides Dispose to clean up the component list.
-    Protected Overloads Sub Dispose(ByVal disposing As Boolean)
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()
         End If
