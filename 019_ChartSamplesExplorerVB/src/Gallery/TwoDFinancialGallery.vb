@@ -1,3 +1,4 @@
+Imports System.Collections.Generic
 Imports Infragistics.Win.Misc
 Imports Infragistics.Win.UltraWinEditors
 
@@ -6,6 +7,13 @@ Public Partial Class TwoDFinancialGallery
     Inherits Form
     Public Sub New()
         InitializeComponent()
+    End Sub
+    Private ReadOnly hoverFonts As New HashSet(Of System.Drawing.Font)()
+    Private Sub SetLabelFontStyle(lbl As Label, style As FontStyle)
+        Dim oldFont As System.Drawing.Font = lbl.Font
+        lbl.Font = New System.Drawing.Font(oldFont.FontFamily, oldFont.Size, style)
+        hoverFonts.Add(lbl.Font)
+        If hoverFonts.Remove(oldFont) Then oldFont.Dispose()
     End Sub
     ''' <summary>
     ''' Shared by the thumbnail and the caption, so hovering either one highlights the whole gallery
@@ -26,7 +34,7 @@ Public Partial Class TwoDFinancialGallery
                     lbl.ForeColor = System.Drawing.Color.Blue
                     ' Font properties are read-only, so a new Font is built. The style becomes
                     ' Underline alone, replacing any other style.
-                    lbl.Font = New System.Drawing.Font(lbl.Font.FontFamily, lbl.Font.Size, FontStyle.Underline)
+                    SetLabelFontStyle(lbl, FontStyle.Underline)
                 End If
             Next
 
@@ -40,7 +48,7 @@ Public Partial Class TwoDFinancialGallery
                 If con.GetType() Is GetType(Label) Then
                     Dim lbl As Label = CType(con, Label)
                     lbl.ForeColor = System.Drawing.Color.Blue
-                    lbl.Font = New System.Drawing.Font(lbl.Font.FontFamily, lbl.Font.Size, FontStyle.Underline)
+                    SetLabelFontStyle(lbl, FontStyle.Underline)
                 End If
             Next
 
@@ -62,8 +70,8 @@ Public Partial Class TwoDFinancialGallery
                 If con.GetType() Is GetType(Label) Then
                     Dim lbl As Label = CType(con, Label)
                     lbl.ForeColor = System.Drawing.Color.Black
-                    ' With no style argument the font comes back Regular, dropping the underline.
-                    lbl.Font = New System.Drawing.Font(lbl.Font.FontFamily, lbl.Font.Size)
+                    ' With the Regular style the font comes back Regular, dropping the underline.
+                    SetLabelFontStyle(lbl, FontStyle.Regular)
                 End If
             Next
 
@@ -77,7 +85,7 @@ Public Partial Class TwoDFinancialGallery
                 If con.GetType() Is GetType(Label) Then
                     Dim lbl As Label = CType(con, Label)
                     lbl.ForeColor = System.Drawing.Color.Black
-                    lbl.Font = New System.Drawing.Font(lbl.Font.FontFamily, lbl.Font.Size)
+                    SetLabelFontStyle(lbl, FontStyle.Regular)
                 End If
             Next
 
