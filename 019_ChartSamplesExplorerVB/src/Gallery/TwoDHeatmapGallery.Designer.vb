@@ -3,7 +3,7 @@ Partial Class TwoDHeatmapGallery
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
-    Protected Overloads Sub Dispose(ByVal disposing As Boolean)
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
             If (components IsNot Nothing) Then
                 components.Dispose()
