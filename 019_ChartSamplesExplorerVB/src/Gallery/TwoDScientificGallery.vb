@@ -5,6 +5,16 @@ Partial Public Class TwoDScientificGallery
         InitializeComponent()
     End Sub
 
+    Private ReadOnly createdFonts As New System.Collections.Generic.List(Of Font)
+
+    Private Sub SetLabelFont(ByVal lbl As Label, ByVal style As FontStyle)
+        Dim old As Font = lbl.Font
+        Dim created As New Font(old.FontFamily, old.Size, style)
+        lbl.Font = created
+        If createdFonts.Remove(old) Then old.Dispose()
+        createdFonts.Add(created)
+    End Sub
+
     Private Sub picturepanel_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ultraPictureBox1.MouseEnter, label10.MouseEnter
         Me.Cursor = Cursors.Hand
 
@@ -22,7 +32,7 @@ Partial Public Class TwoDScientificGallery
                     lbl.ForeColor = Color.Blue
                     ' This font has only the Underline style, so any bold or italic from the
                     ' designer is dropped.
-                    lbl.Font = New Font(lbl.Font.FontFamily, lbl.Font.Size, FontStyle.Underline)
+                    SetLabelFont(lbl, FontStyle.Underline)
                 End If
             Next
         End If
@@ -36,7 +46,7 @@ Partial Public Class TwoDScientificGallery
                 If ctl.GetType() Is GetType(Label) Then
                     Dim lbl As Label = DirectCast(ctl, Label)
                     lbl.ForeColor = Color.Blue
-                    lbl.Font = New Font(lbl.Font.FontFamily, lbl.Font.Size, FontStyle.Underline)
+                    SetLabelFont(lbl, FontStyle.Underline)
                 End If
             Next
         End If
@@ -54,9 +64,9 @@ Partial Public Class TwoDScientificGallery
                 If ctl.GetType() Is GetType(Label) Then
                     Dim lbl As Label = DirectCast(ctl, Label)
                     lbl.ForeColor = Color.Black
-                    ' Without a style argument the font is Regular, which clears the underline set
+                    ' The Regular style clears the underline set
                     ' on enter.
-                    lbl.Font = New Font(lbl.Font.FontFamily, lbl.Font.Size)
+                    SetLabelFont(lbl, FontStyle.Regular)
                 End If
             Next
         End If
@@ -70,7 +80,7 @@ Partial Public Class TwoDScientificGallery
                 If ctl.GetType() Is GetType(Label) Then
                     Dim lbl As Label = DirectCast(ctl, Label)
                     lbl.ForeColor = Color.Black
-                    lbl.Font = New Font(lbl.Font.FontFamily, lbl.Font.Size)
+                    SetLabelFont(lbl, FontStyle.Regular)
                 End If
             Next
         End If
