@@ -9,7 +9,7 @@ Partial Class TwoDStatisticalGallery
 	''' Clean up any resources being used.
 	''' </summary>
 	''' <param name="disposing">true if managed resources should be disposed; otherwise, false.</param>
-	Protected Overloads Sub Dispose(disposing As Boolean)
+	Protected Overrides Sub Dispose(disposing As Boolean)
 		If disposing AndAlso If(components IsNot Nothing, True, False) Then
 			components.Dispose()
 		End If
