@@ -29,7 +29,7 @@ Partial Public Class SamplesExplorerMain
     ''' Dispose
     ''' </summary>
     ''' <param name="disposing"></param>
-    Protected Overloads Sub Dispose(ByVal disposing As Boolean)
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()
         End If
