@@ -11,6 +11,7 @@ Imports Infragistics.Win.Misc
 Imports Infragistics.Win.UltraWinEditors
 Imports Infragistics.Win.UltraWinDock
 Imports System.Configuration
+Imports System.Collections.Generic
 
 Partial Public Class SamplesExplorerMain
 
@@ -95,7 +96,16 @@ Partial Public Class SamplesExplorerMain
 
         ' Groups are cleared first so that Refresh Navigation rebuilds the bar rather than
         ' appending to it. This also drops the group added by the designer.
+        Dim oldPanes As New List(Of UltraExplorerBarContainerControl)()
+        For Each oldGroup As UltraExplorerBarGroup In Me.ultraExplorerBar1.Groups
+            If oldGroup.Container IsNot Nothing Then
+                oldPanes.Add(oldGroup.Container)
+            End If
+        Next
         Me.ultraExplorerBar1.Groups.Clear()
+        For Each oldPane As UltraExplorerBarContainerControl In oldPanes
+            oldPane.Dispose()
+        Next
 
         Dim navigationXmlDocument As XmlDocument = Nothing
 
@@ -144,7 +154,7 @@ Partial Public Class SamplesExplorerMain
                 explorerBarGroup.Key = DirectCast(productGroupNode, XmlElement).GetAttribute("id")
 
                 'Set product icon if available
-                If DirectCast(productGroupNode, XmlElement).GetAttribute("iconindex") <> "" AndAlso Not Me.imageListExplorerBar.Images(Int32.Parse(DirectCast(productGroupNode, XmlElement).GetAttribute("iconindex"))) Is Nothing Then
+                If DirectCast(productGroupNode, XmlElement).GetAttribute("iconindex") <> "" AndAlso Int32.Parse(DirectCast(productGroupNode, XmlElement).GetAttribute("iconindex")) < Me.imageListExplorerBar.Images.Count AndAlso Not Me.imageListExplorerBar.Images(Int32.Parse(DirectCast(productGroupNode, XmlElement).GetAttribute("iconindex"))) Is Nothing Then
                     explorerBarGroup.Settings.AppearancesLarge.HeaderAppearance.Image = Me.imageListExplorerBar.Images(Int32.Parse(DirectCast(productGroupNode, XmlElement).GetAttribute("iconindex")))
                     explorerBarGroup.Settings.AppearancesLarge.SelectedHeaderAppearance.Image = Me.imageListExplorerBar.Images(Int32.Parse(DirectCast(productGroupNode, XmlElement).GetAttribute("iconindex")))
                 End If
