@@ -30,6 +30,7 @@ Public Class DateTimeUC
     Set(value As Date)
       Me.dteDate.Value = value
       Me.umeTime.Value = value
+      Me.cachedDate = value
     End Set
   End Property
 
