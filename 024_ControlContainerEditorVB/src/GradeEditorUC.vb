@@ -85,6 +85,7 @@ Public Class GradeEditorUC
   End Sub
 
   Private Sub GradeEditorUC_PropertyChanged(ByVal sender As Object, ByVal e As System.ComponentModel.PropertyChangedEventArgs)
+    Me.UpdateUI()
     Me.FireGradesChanged()
   End Sub
 
