@@ -50,9 +50,9 @@ Public Class NumberControl
             Dim i As Integer = 0
             ' Text that does not parse as an integer clears the value to null.
             If Integer.TryParse(value, i) Then
-                m_value = i
+                Me.Value = i
             Else
-                m_value = New Nullable(Of Integer)()
+                Me.Value = New Nullable(Of Integer)()
             End If
         End Set
     End Property
@@ -94,7 +94,7 @@ Public Class NumberControl
     Private Sub btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDown.Click, btnUp.Click
         Dim dir As Integer = CInt(IIf(sender Is btnUp, 1, -1))
         ' A null value counts as 0, so Up from empty gives 1.
-        Dim val As Integer = CInt(IIf(Not Me.Value.HasValue(), 0, Me.Value.Value()))
+        Dim val As Integer = Me.Value.GetValueOrDefault()
         Me.Value = New Nullable(Of Integer)(val + dir)
     End Sub
 
