@@ -40,18 +40,20 @@ Public Class frmMain
         If sfd.ShowDialog = DialogResult.OK Then
             Try
 
-                Dim stream = sfd.OpenFile
-                currentWorkbook.Save(stream)
-                stream.Close()
+                Using stream = sfd.OpenFile
+                    currentWorkbook.Save(stream)
+                    stream.Close()
+                End Using
+                Try
+                    Diagnostics.Process.Start(sfd.FileName)
+                Catch ex As Exception
+                    Dim errorMessage = String.Format(My.Resources.NamedTables_SaveError, ex.Message)
+                    MessageBox.Show(errorMessage)
+                End Try
             Catch ex As IOException
                 MessageBox.Show(ex.Message)
             End Try
         End If
-        Try
-            Diagnostics.Process.Start(sfd.FileName)
-        Catch ex As Exception
-            Dim errorMessage = String.Format(My.Resources.NamedTables_SaveError, ex.Message)
-        End Try
     End Sub
     Private Sub LoadWorkbook()
         ' If the load below throws, no earlier workbook stays in use.
