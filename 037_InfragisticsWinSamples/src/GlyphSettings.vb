@@ -138,15 +138,15 @@ Public Class GlyphSettings
 
         Select Case checkState
             Case checkState.Checked
-                _checkedImages = New Image(maxCount) {}
+                If _checkedImages Is Nothing Then _checkedImages = New Image(maxCount) {}
 
                 images = _checkedImages
             Case checkState.Unchecked
-                _uncheckedImages = New Image(maxCount) {}
+                If _uncheckedImages Is Nothing Then _uncheckedImages = New Image(maxCount) {}
 
                 images = _uncheckedImages
             Case checkState.Indeterminate
-                _indeterminateImages = New Image(maxCount) {}
+                If _indeterminateImages Is Nothing Then _indeterminateImages = New Image(maxCount) {}
 
                 images = _indeterminateImages
         End Select
