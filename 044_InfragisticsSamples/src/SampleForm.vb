@@ -3,10 +3,11 @@ Public Class SampleForm
     Sub New()
 
         ' When the theme resource is missing, the default look is kept.
-        Dim themeStream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If themeStream IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
-        End If
+        Using themeStream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If themeStream IsNot Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
+            End If
+        End Using
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
