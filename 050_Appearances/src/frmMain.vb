@@ -272,7 +272,7 @@ Public Class frmMain
         pnt = System.Windows.Forms.Cursor.Position
 
         'convert it to client coordinate
-        pnt = Me.PointToClient(pnt)
+        pnt = trvHierarchy.PointToClient(pnt)
 
         'get the node at those coordinates, if any
         nodClicked = trvHierarchy.GetNodeAt(pnt)
