@@ -198,8 +198,9 @@ Partial Public Class Main
 
         ' This is a System.Drawing.Graphics over the canvas, so it takes System.Drawing pens such
         ' as Pens.Green rather than the report's own pen types.
-        Dim g As System.Drawing.Graphics = canvas.CreateGraphics()
-        g.DrawRectangle(Pens.Green, New System.Drawing.Rectangle(10, 10, 20, 20))
+        Using g As System.Drawing.Graphics = canvas.CreateGraphics()
+            g.DrawRectangle(Pens.Green, New System.Drawing.Rectangle(10, 10, 20, 20))
+        End Using
 
         ' Hyperlink state is open from StartHyperlink until EndHyperlink. The area added in
         ' between becomes the clickable region.
@@ -306,9 +307,9 @@ Partial Public Class Main
         text.AddContent("HTML")
 
         Dim container As Global.Infragistics.Documents.Reports.Report.IContainer = section.AddContainer("Container1")
-        ' This path is relative to the current working directory, not to Application.StartupPath
-        ' as in the other handlers. Launching from another folder changes which file is opened.
-        Dim input As New FileStream("../Resources/" + My.Resources.Resources.Converters_HTMLUrl, FileMode.Open, FileAccess.Read)
+        ' This path is built from Application.StartupPath, going up one folder to Resources, so
+        ' the working directory does not change which file is opened.
+        Dim input As New FileStream(Path.Combine(Application.StartupPath, "../Resources/" + My.Resources.Resources.Converters_HTMLUrl), FileMode.Open, FileAccess.Read)
         Dim example As New HTMLExample
         example.Load(container, input)
         ' Each stream is closed only after Load returns, so the converter reads the whole file
@@ -322,7 +323,7 @@ Partial Public Class Main
         text.AddContent("RTF")
 
         container = section.AddContainer("Container2")
-        input = New FileStream("../Resources/" + My.Resources.Resources.Converters_RTFUrl, FileMode.Open, FileAccess.Read)
+        input = New FileStream(Path.Combine(Application.StartupPath, "../Resources/" + My.Resources.Resources.Converters_RTFUrl), FileMode.Open, FileAccess.Read)
         Dim rtfExample As New RTFExample
         rtfExample.Load(container, input)
         input.Close()
@@ -334,7 +335,7 @@ Partial Public Class Main
         text.AddContent("TXT")
 
         container = section.AddContainer("Container3")
-        input = New FileStream("../Resources/" + My.Resources.Resources.Converters_TXTUrl, FileMode.Open, FileAccess.Read)
+        input = New FileStream(Path.Combine(Application.StartupPath, "../Resources/" + My.Resources.Resources.Converters_TXTUrl), FileMode.Open, FileAccess.Read)
         Dim txtExample As New TXTExample
         txtExample.Load(container, input)
         input.Close()
@@ -367,6 +368,7 @@ Partial Public Class Main
         Dim buffer As Global.Infragistics.Documents.Reports.Utils.FileBuffer = New Global.Infragistics.Documents.Reports.Utils.FileBuffer("buffer.dat")
         report.FileBuffer = buffer
 
+        Try
         Dim i As Integer = 1
         Do While i <= 24
             Dim text As Global.Infragistics.Documents.Reports.Report.Text.IText = section.AddText
@@ -385,9 +387,11 @@ Partial Public Class Main
 
         Me.PublishReport()
         Me.OpenReport()
+        Finally
         ' The buffer is closed last because the images attached to it belong to the report that
         ' PublishReport writes and OpenReport shows.
         buffer.Close()
+        End Try
     End Sub
 #End Region
 End Class
