@@ -80,6 +80,8 @@ Public Class GanttView
         ' ProjectKey.
         CreateProject()
         CreateTasks()
+        ' This expands the tree through the chart's CalendarInfo, which CreateProject assigned.
+        chkExpandCollapseTasks.Checked = True
 
     End Sub
 #End Region ' Form Loading
@@ -111,10 +113,9 @@ Public Class GanttView
         If chkConstraint.Checked Then
             AddConstraints()
         Else
-            ' Unchecking does not leave the tasks without a constraint; they get different
-            ' constraint types from those in AddConstraints.
-            _budgetTask.Constraint = Win.UltraWinSchedule.TaskConstraint.AsLateAsPossible
-            _meetEngineer.Constraint = Win.UltraWinSchedule.TaskConstraint.FinishNoEarlierThan
+            ' Unchecking returns the tasks to the unconstrained default.
+            _budgetTask.Constraint = Win.UltraWinSchedule.TaskConstraint.AsSoonAsPossible
+            _meetEngineer.Constraint = Win.UltraWinSchedule.TaskConstraint.AsSoonAsPossible
         End If
     End Sub
 
@@ -210,9 +211,9 @@ Public Class GanttView
 
     Private Sub cmbTaskDragOptions_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs)
         Dim cmbx As Infragistics.Win.UltraWinEditors.UltraComboEditor = CType(sender, Infragistics.Win.UltraWinEditors.UltraComboEditor)
-        ' Same index-to-enum cast as the row selector style, so it depends on the enum's values
-        ' matching list positions.
-        ultraGanttView1.TimelineSettings.AllowedDragActions = CType(cmbx.SelectedIndex, Infragistics.Win.UltraWinSchedule.BarDragActions)
+        ' The selected item's enum value is used, because this flags enum's values do not match
+        ' list positions.
+        ultraGanttView1.TimelineSettings.AllowedDragActions = CType(cmbx.Value, Infragistics.Win.UltraWinSchedule.BarDragActions)
     End Sub
 
     Private Sub utbBarHeight_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
@@ -325,9 +326,6 @@ Public Class GanttView
         utbBarHeight.Value = 10
         utbPercentComplete.Value = 5
         chkHeaderTextInterval.Checked = True
-        ' This expands the tree through the chart's CalendarInfo, which CreateProject assigns
-        ' later in Form1Load.
-        chkExpandCollapseTasks.Checked = True
         chkHeaderTextInterval.Checked = True
         ' This fires the header-format handler, which does nothing unless exactly one additional
         ' interval exists.
