@@ -74,6 +74,10 @@ Partial Public Class MdiForm
 
         e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
         e.Graphics.DrawString(Line2, ArtistFont, TextBrush, New PointF(100, 100))
+
+        TextBrush.Dispose()
+        ArtistFont.Dispose()
+        StrAlbumTimes.Dispose()
     End Sub
 
 #End Region 'Event Handlers
