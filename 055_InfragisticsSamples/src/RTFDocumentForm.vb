@@ -159,11 +159,11 @@ Public Class RTFDocumentForm
                 Dim rtbText As String = Me.richTextBox1.Text
 
                 ' EndIndex is treated as inclusive. For "teh cat" with StartIndex 0 and EndIndex
-                ' 2, this gives "" + "the" + " cat". Assigning Text replaces the whole contents of
-                ' the box.
-                Me.richTextBox1.Text = rtbText.Substring(0, lastClickedSpellingError.StartIndex) + _
-                    suggestion + _
-                    rtbText.Substring(lastClickedSpellingError.EndIndex + 1)
+                ' 2, this gives "" + "the" + " cat". Only the misspelled range is replaced, so the
+                ' formatting of the rest of the box is kept.
+                Me.richTextBox1.Select(lastClickedSpellingError.StartIndex, _
+                    lastClickedSpellingError.EndIndex + 1 - lastClickedSpellingError.StartIndex)
+                Me.richTextBox1.SelectedText = suggestion
         End Select
     End Sub
     ''' <summary>
@@ -208,9 +208,14 @@ Public Class RTFDocumentForm
                 Dim fromTool1 As FontListTool = CType(e.Tool, FontListTool)
 
                 Try
-                    ' Create new font
-                    Me.richTextBox1.SelectionFont = _
-                    New Font(fromTool1.Text, Me.richTextBox1.SelectionFont.Size, Me.richTextBox1.SelectionFont.Style)
+                    If Me.richTextBox1.SelectionFont Is Nothing Then
+                        ' Obtain info from tools
+                        Me.richTextBox1.SelectionFont = Me.GetCurrentFontInfo()
+                    Else
+                        ' Create new font
+                        Me.richTextBox1.SelectionFont = _
+                        New Font(fromTool1.Text, Me.richTextBox1.SelectionFont.Size, Me.richTextBox1.SelectionFont.Style)
+                    End If
 
                 Catch
 
