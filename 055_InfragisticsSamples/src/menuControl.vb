@@ -27,7 +27,9 @@ Partial Public Class MenuControl
         ' they are created. If no theme stream is found, the controls keep their default look.
         Dim stream As IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
         If stream IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(stream)
+            Using stream
+                Infragistics.Win.AppStyling.StyleManager.Load(stream)
+            End Using
         End If
         InitializeComponent()
         ' Handlers are attached after InitializeComponent because ultraToolbarsManager1 does
