@@ -77,6 +77,7 @@ Public Class SampleForm
         ' If the theme resource is not found, the form keeps its default styling.
         If theme IsNot Nothing Then
             StyleManager.Load(theme)
+            theme.Dispose()
         End If
         ' This call is required by the designer.
         InitializeComponent()
