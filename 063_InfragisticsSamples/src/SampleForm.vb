@@ -11,6 +11,7 @@ Public Class SampleForm
         ' The theme is optional, and the default styling stays when it is missing.
         If stream IsNot Nothing Then
             Infragistics.Win.AppStyling.StyleManager.Load(stream)
+            stream.Dispose()
         End If
 
         ' This call is required by the Windows Form Designer.
