@@ -101,6 +101,7 @@ Public Class Form1
             'Get Last Row of Multi-Tiered Grid
             '***************************************************************************
             x_Row = Me.UltraGrid1.GetRow(Infragistics.Win.UltraWinGrid.ChildRow.Last)
+            If x_Row Is Nothing Then Exit Sub
             ' Descends through last children to the deepest last descendant, e.g. the last
             ' customer's last order.
             Do While x_Row.HasChild
