@@ -118,11 +118,13 @@ Public Class Form1
 
             If (addAutoCorrectionDialog.Correction <> "" AndAlso addAutoCorrectionDialog.ErrorToBeCorrected <> "") Then
 
-                ' Hashtable.Add throws ArgumentException when the key already exists. In that case
-                ' the list view item below is not added.
-                autoCorrections.Add(addAutoCorrectionDialog.ErrorToBeCorrected, addAutoCorrectionDialog.Correction)
-                Dim lvItem As New Infragistics.Win.UltraWinListView.UltraListViewItem(addAutoCorrectionDialog.ErrorToBeCorrected, New Object() {addAutoCorrectionDialog.Correction})
-                lvAutoCorrections.Items.Add(lvItem)
+                ' Hashtable.Add throws ArgumentException when the key already exists, so an
+                ' existing entry is left as it is.
+                If (Not autoCorrections.ContainsKey(addAutoCorrectionDialog.ErrorToBeCorrected)) Then
+                    autoCorrections.Add(addAutoCorrectionDialog.ErrorToBeCorrected, addAutoCorrectionDialog.Correction)
+                    Dim lvItem As New Infragistics.Win.UltraWinListView.UltraListViewItem(addAutoCorrectionDialog.ErrorToBeCorrected, New Object() {addAutoCorrectionDialog.Correction})
+                    lvAutoCorrections.Items.Add(lvItem)
+                End If
 
             End If
 
