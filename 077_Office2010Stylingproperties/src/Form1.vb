@@ -40,7 +40,7 @@ Public Class Form1
         Me.UltraListView1.Items(2).Value = rm.GetString("MyMusic")
         Me.UltraListView1.Items.Add(rm.GetString("Value4"))
         Me.UltraListView1.Items(3).Value = rm.GetString("Documents")
-        Me.UltraListView1.Items.Add(rm.GetString("Value4"))
+        Me.UltraListView1.Items.Add(rm.GetString("Value5"))
         Me.UltraListView1.Items(4).Value = rm.GetString("Favourites")
         Me.UltraListView1.View = Infragistics.Win.UltraWinListView.UltraListViewStyle.Details
         Me.UltraListView1.ViewSettingsList.ImageList = Me.imageList1
@@ -70,7 +70,7 @@ Public Class Form1
         ' handler applies it to the sample controls.
         Me.cmbDisplayStyle.Value = Infragistics.Win.EmbeddableElementDisplayStyle.Office2010
         Me.cmbButtonStyle.Value = Infragistics.Win.UIElementButtonStyle.Office2010Button
-        Me.cmbViewStyle.Value = 6
+        Me.cmbViewStyle.Value = Infragistics.Win.UltraWinScrollBar.ScrollBarViewStyle.Office2010
         Me.cmbStyle.Value = Infragistics.Win.UltraWinToolbars.ToolbarStyle.Office2010
         ' The glyphs are set only in the CheckedChanged handler, which runs only when Checked
         ' actually changes.
