@@ -29,7 +29,7 @@ Public Class TestData
 		' setter.
 		modItem.Value += rnd.Next(10)
 		If modItem.CeilingReached Then
-			items.Remove(modItem)
+			Me.Remove(modItem)
 		End If
 	End If
 	End Sub
