@@ -52,7 +52,7 @@ Public Class UltraTreePropertyGrid
         If _selectedObject IsNot Nothing Then
             Me.ultraTree1.ViewStyle = ViewStyle.OutlookExpress
             Me.ultraTree1.Indent = 15
-            Me.ultraTree1.Override.SelectionType = Infragistics.Win.UltraWinTree.SelectType.None
+            Me.ultraTree1.Override.SelectionType = Infragistics.Win.UltraWinTree.SelectType.Single
             Me.ultraTree1.ColumnSettings.BorderStyleCell = Infragistics.Win.UIElementBorderStyle.Solid
             Me.ultraTree1.ColumnSettings.CellAppearance.BorderColor = SystemColors.Control
             Me.ultraTree1.ColumnSettings.LabelPosition = NodeLayoutLabelPosition.None
