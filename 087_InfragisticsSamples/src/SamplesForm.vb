@@ -48,6 +48,7 @@ Public Class SamplesForm
 
 		If stream IsNot Nothing Then
 			Infragistics.Win.AppStyling.StyleManager.Load(stream)
+			stream.Dispose()
 		End If
 
 		' This must run before CreateChart, which reads the picker, track bar and checkbox
