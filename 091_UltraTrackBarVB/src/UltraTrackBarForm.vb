@@ -106,8 +106,8 @@ Partial Public Class UltraTrackBarForm
 
                     ' Adding 10 first makes an increment land on the tens above and a decrement on
                     ' the tens below; for example, 123 steps to 133 and ends at 140, or to 113 and
-                    ' ends at 110. CInt rounds halves to even, so 115 becomes 120.
-                    newScale = CInt(newScale / 10) * 10
+                    ' ends at 110. Integer division drops the ones digit, so 115 becomes 110.
+                    newScale = (newScale \ 10) * 10
                     e.NewValue = newScale
                 End If
 
