@@ -27,6 +27,7 @@ Public Class MainForm
         If Not Me.UltraGrid1.DisplayLayout.ValueLists.Exists("vList") Then
             CreateValueList(Me.UltraGrid1)
         End If
+        UltraCheckEditor_FondBold_CheckedChanged(Me.UltraCheckEditor_FontBold, EventArgs.Empty)
     End Sub
 
     Private Sub UltraCheckEditor_FondBold_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles UltraCheckEditor_FontBold.CheckedChanged
