@@ -35,6 +35,7 @@ Public Class SamplesForm
         Dim stream As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
         If stream IsNot Nothing Then
             Infragistics.Win.AppStyling.StyleManager.Load(stream)
+            stream.Dispose()
         End If
         Me.InitializeForm()
         Me.uComLabelsPosition.DataSource = System.Enum.GetValues(GetType(Infragistics.Win.DataVisualization.LabelsPosition))
