@@ -175,6 +175,7 @@ Public Class Form1
             ultraProgressBarHorizontal.FillAppearance.ImageBackground = Nothing
             ultraProgressBarVertical.FillAppearance.ImageBackground = Nothing
         End If
+        ResetFillForeColor()
     End Sub
 
 #End Region
@@ -303,8 +304,9 @@ Public Class Form1
         Dim manager As GetStyleLibrary = New GetStyleLibrary()
         StyleManager.Load(manager.GetIsl())
 
-        ultraProgressBarVertical.Step = CInt(ultraProgressBarHorizontal.Step = numericUpDownStep.Value)
-        timerAutoRun.Interval = Convert.ToInt32(numericUpDownSpeed.Value)
+        ultraProgressBarHorizontal.Step = Convert.ToInt32(numericUpDownStep.Value)
+        ultraProgressBarVertical.Step = ultraProgressBarHorizontal.Step
+        timerAutoRun.Interval = 110 - Convert.ToInt32(numericUpDownSpeed.Value)
 
         'Initialize the Combo Box with Progress Bar Styles
         InitializeCombo(comboBoxStyle, Infragistics.Win.UltraWinProgressBar.ProgressBarStyle.Default)
