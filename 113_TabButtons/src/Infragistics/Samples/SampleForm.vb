@@ -15,13 +15,14 @@ Namespace Infragistics.Samples
     Public Partial Class SampleForm
         Inherits Form
         Public Sub New()
-            Dim s As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme( _
+            Using s As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme( _
                                 "SampleBrowser.isl", Nothing)
 
             ' GetTheme can return Nothing, and the style load is skipped then.
             If s IsNot Nothing Then
                 Infragistics.Win.AppStyling.StyleManager.Load(s)
             End If
+            End Using
             InitializeComponent()
 
             ' Handlers are attached after InitializeComponent, so designer-set values such as
