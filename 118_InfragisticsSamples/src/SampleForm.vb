@@ -44,7 +44,11 @@ Partial Public Class SampleForm
         ' When no theme stream is found, the form keeps its default styling.
         If sl IsNot Nothing Then
 
-            Infragistics.Win.AppStyling.StyleManager.Load(sl)
+            Try
+                Infragistics.Win.AppStyling.StyleManager.Load(sl)
+            Finally
+                sl.Dispose()
+            End Try
         End If
 
         ' Initialize form settings
