@@ -185,7 +185,7 @@ Partial Public Class SampleForm
 		' The interval slider allows steps from 10 to 100 price units.
 		utbYAxisInterval.MinValue = 10
 		utbYAxisInterval.MaxValue = 100
-		utbYAxisInterval.Value = utbYAxisInterval.Value
+		utbYAxisInterval.Value = (utbYAxisInterval.MinValue + utbYAxisInterval.MaxValue) \ 2
 		lblYAxisInterval.Text = String.Format("{0} {1}", My.Resources.YAxisInterval, utbYAxisInterval.Value)
 
     End Sub
