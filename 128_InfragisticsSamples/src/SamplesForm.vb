@@ -100,6 +100,6 @@ Public Class SamplesForm
         combo.DataSource = enumerations
         combo.DropDownStyle = Win.DropDownStyle.DropDownList
         ' An enum with no values would make GetValue(0) throw.
-        combo.SelectedText = enumerations.GetValue(0).ToString
+        combo.SelectedIndex = 0
     End Sub
 End Class
