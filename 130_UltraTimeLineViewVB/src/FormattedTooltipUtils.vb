@@ -33,7 +33,9 @@ Public Class FormattedTooltipUtils
 				Using stream As Stream = _
 					(Assembly.GetExecutingAssembly().GetManifestResourceStream("UltraTimeLineView_VB.Information.png"))
 
-					m_informationImage = (FormattedLinkEditor.EncodeImage(Image.FromStream(stream)))
+					Using img As Image = Image.FromStream(stream)
+						m_informationImage = (FormattedLinkEditor.EncodeImage(img))
+					End Using
 				End Using
 			End If
 
@@ -47,7 +49,9 @@ Public Class FormattedTooltipUtils
 				Using stream As Stream = _
 					(Assembly.GetExecutingAssembly().GetManifestResourceStream("UltraTimeLineView_VB.Property.png"))
 
-					m_propertyImage = (FormattedLinkEditor.EncodeImage(Image.FromStream(stream)))
+					Using img As Image = Image.FromStream(stream)
+						m_propertyImage = (FormattedLinkEditor.EncodeImage(img))
+					End Using
 				End Using
 			End If
 
