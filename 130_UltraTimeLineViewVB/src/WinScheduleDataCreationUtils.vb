@@ -124,7 +124,7 @@ Public Module WinScheduleDataCreationUtils
 			endTime = startTime.AddMinutes(rnd.Next(5, 180))
 			row("StartDateTime") = startTime
 			row("EndDateTime") = endTime
-			Dim ownerIndex As Integer = rnd.Next(0, Owners.Length - 1)
+			Dim ownerIndex As Integer = rnd.Next(0, Owners.Length)
 			row("OwnerKey") = Owners(ownerIndex)
 
 			' This returns 0 or 1, so roughly half the appointments get a reminder.
