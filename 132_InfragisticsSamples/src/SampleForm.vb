@@ -57,6 +57,10 @@ Public Class SampleForm
         ' A new timer is made only when none is running, so repeated Start clicks never run two
         ' timers at once. At 100 ms the charts shift ten times a second.
         If _timer Is Nothing OrElse Not _timer.Enabled Then
+            If _timer IsNot Nothing Then
+                RemoveHandler _timer.Tick, AddressOf _timer_Tick
+                _timer.Dispose()
+            End If
             _timer = New System.Windows.Forms.Timer()
             _timer.Interval = 100
             AddHandler _timer.Tick, AddressOf _timer_Tick
@@ -68,6 +72,15 @@ Public Class SampleForm
         ' Stop only disables the timer. The next Start makes a new one.
         If _timer IsNot Nothing AndAlso _timer.Enabled = True Then
             _timer.Stop()
+        End If
+    End Sub
+
+    Private Sub SampleForm_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If _timer IsNot Nothing Then
+            _timer.Stop()
+            RemoveHandler _timer.Tick, AddressOf _timer_Tick
+            _timer.Dispose()
+            _timer = Nothing
         End If
     End Sub
 
@@ -90,6 +103,7 @@ Public Class SampleForm
         ' If the theme resource is not found, the form keeps its default styling.
         If (themeStream IsNot Nothing) Then
             StyleManager.Load(themeStream)
+            themeStream.Dispose()
         End If
         InitializeComponent()
         InitializeForm()
