@@ -25,6 +25,7 @@ Public Class SamplesForm
         ' Load the stylemanager settings
         Dim theme As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
         If Not theme Is Nothing Then Infragistics.Win.AppStyling.StyleManager.Load(theme)
+        If Not theme Is Nothing Then theme.Dispose()
 
         InitializeForm()
         ' Order matters here. The zoom panels and the active panel must exist before
