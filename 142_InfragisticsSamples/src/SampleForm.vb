@@ -78,6 +78,7 @@ Public Class SampleForm
                 ' The center panel is expected to hold only the chart, so clearing it removes the
                 ' old chart before the new one is added.
                 Me.PanelCenter.ClientArea.Controls.Clear()
+                If Me.DataChart IsNot Nothing Then Me.DataChart.Dispose()
             End If
 
             Dim scatterType As String = cmb.SelectedItem.DataValue.ToString()
