@@ -65,8 +65,8 @@ Partial Public Class SamplesForm
 		InitializeColumn(band.Columns("City"), groupSaleLocation, 1)
 		Dim groupCarDetails As UltraGridGroup = AddGroup("CarDetails")
 		InitializeColumn(band.Columns("Brand"), groupCarDetails, 0)
-		InitializeColumn(band.Columns("Model"), groupCarDetails, 0)
-		InitializeColumn(band.Columns("Year"), groupCarDetails, 0)
+		InitializeColumn(band.Columns("Model"), groupCarDetails, 1)
+		InitializeColumn(band.Columns("Year"), groupCarDetails, 2)
 		' SalesDate gets no parent group, so it sits outside every titled column set.
 		InitializeColumn(band.Columns("SalesDate"), Nothing, 0)
 		' Runs after grouping so widths fit the captions and the visible rows.
