@@ -16,8 +16,9 @@ Public Class SampleForm
         MyBase.New()
         ' The theme is loaded before the controls are built; when no theme stream is found, the
         ' default look stays.
-        Dim style As Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If style IsNot Nothing Then Win.AppStyling.StyleManager.Load(style)
+        Using style As Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If style IsNot Nothing Then Win.AppStyling.StyleManager.Load(style)
+        End Using
         InitializeComponent()
         InitializeForm()
     End Sub
