@@ -23,10 +23,11 @@ Partial Public Class SampleForm
     Public Sub New()
         ' Loaded before InitializeComponent. When the theme resource is missing the stream is
         ' Nothing and no style is applied.
-        Dim styleStream As IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If styleStream IsNot Nothing Then
-            Win.AppStyling.StyleManager.Load(styleStream)
-        End If
+        Using styleStream As IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If styleStream IsNot Nothing Then
+                Win.AppStyling.StyleManager.Load(styleStream)
+            End If
+        End Using
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
@@ -62,9 +63,12 @@ Partial Public Class SampleForm
     End Sub
 
     Private Sub cmbMultipleLargeTiles_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' The combo allows typed text, so anything that is not an integer makes Integer.Parse
-        ' throw FormatException.
-        ultraTilePanel1.MaximumVisibleLargeTiles = Integer.Parse(cmbMultipleLargeTiles.Text)
+        ' The combo allows typed text, so anything that is not an integer is ignored and the
+        ' current limit is kept.
+        Dim largeTiles As Integer
+        If Integer.TryParse(cmbMultipleLargeTiles.Text, largeTiles) Then
+            ultraTilePanel1.MaximumVisibleLargeTiles = largeTiles
+        End If
     End Sub
 
     Private Sub cmbTileHeaders_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
