@@ -78,7 +78,7 @@ Partial Public Class SampleForm
                ' 100.
                tbRatio.Enabled = False
 
-               lblRatioValue.Text = String.Format("{0:n}", "1")
+               lblRatioValue.Text = String.Format("{0:n}", 1)
            Else
                ' The trackbar holds hundredths: 54 becomes 0.54.
                BarCode.XDimension = tbXDimension.Value/100
