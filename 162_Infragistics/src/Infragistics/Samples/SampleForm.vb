@@ -27,12 +27,13 @@ Namespace Infragistics.Samples
 		End Sub
 
 		Private Sub SampleForm_Load(ByVal sender As Object, ByVal e As EventArgs)
-			Dim theme As System.IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+			Using theme As System.IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
 			' Without the theme file, the default appearance is kept.
 			If theme IsNot Nothing Then
 				' load the StyleLibrary
 				Infragistics.Win.AppStyling.StyleManager.Load(theme)
 			End If
+			End Using
 
 			' Initialize the components on the form
 			Me.InitializeForm()
