@@ -268,16 +268,16 @@ Partial Public Class TabGroupSettingsControl
 			If Not tgs Is Nothing Then
 				Dim value As Boolean = ckb.Checked
 				If Object.ReferenceEquals(ckb, Me.chkUseInterTabSpacing) Then
-					' Checked means the default spacing is used. The up-down is disabled while
-					' checked.
-					If value Then
+					' Unchecked means the default spacing is used. The up-down is disabled while
+					' unchecked.
+					If Not value Then
 						tgs.InterTabSpacing = DefaultableInteger.Default
 					Else
-						' Unchecking applies the number currently in the up-down as an explicit
+						' Checking applies the number currently in the up-down as an explicit
 						' spacing.
 						tgs.InterTabSpacing = DefaultableInteger.FromInteger(CType(Me.udInterTabSpacing.Value, Integer))
 					End If
-					Me.udInterTabSpacing.Enabled = Not value
+					Me.udInterTabSpacing.Enabled = value
 				ElseIf Object.ReferenceEquals(ckb, Me.chkScrollButtonTypes) Then
 					' DropDownMenu replaces the individual buttons, so the list is disabled while
 					' this is checked.
