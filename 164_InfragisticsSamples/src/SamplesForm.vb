@@ -44,13 +44,13 @@ Partial Public Class SamplesForm
                 ' boxes; InitializeForm starts with styling on.
                 UseAppStyling(Not (checkEditor.Checked))
             Case "chkGroupManager"
-                UseGroupManager(checkEditor.Checked)
-
                 ' Allow-all-up only applies to the row managers, so it is cleared and disabled
                 ' while buttons are grouped by box.
                 If Not (checkEditor.Checked) Then
                     chkAllowAllUp.Checked = False
                 End If
+
+                UseGroupManager(checkEditor.Checked)
 
                 chkAllowAllUp.Enabled = checkEditor.Checked
                 lblAllowAllUp.Enabled = checkEditor.Checked
