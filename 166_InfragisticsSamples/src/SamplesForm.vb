@@ -53,7 +53,10 @@ Public Class SamplesForm
             ' Items are added as plain strings, so this is the series type name matched by
             ' IsVerticalStack and the Select Case blocks.
             Dim stack = comboBox.SelectedItem.DataValue.ToString()
-            If DataChart IsNot Nothing Then DataChart.ResetAxes()
+            If DataChart IsNot Nothing Then
+                DataChart.ResetAxes()
+                DataChart.Dispose()
+            End If
             ' Bar series lay values along X, so they need a numeric X axis and a category Y
             ' axis. All other types use the reverse.
             DataChart = If(IsVerticalStack(stack), CreateVerticalStackedChart(stack), CreateStackedChart(stack))
