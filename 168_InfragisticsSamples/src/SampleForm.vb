@@ -21,6 +21,7 @@ Partial Public Class SampleForm
 		If theme IsNot Nothing Then
 			'   This call allows you to load a theme.
 			Infragistics.Win.AppStyling.StyleManager.Load(theme)
+			theme.Dispose()
 		End If
 		' This call is required by the Windows Form Designer.
 		InitializeComponent()
