@@ -8,7 +8,11 @@ Public Class SampleForm
 		' A missing theme resource yields Nothing; the window then keeps its default look.
 		Dim theme As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
 		If theme IsNot Nothing Then
-			Infragistics.Win.AppStyling.StyleManager.Load(theme)
+			Try
+				Infragistics.Win.AppStyling.StyleManager.Load(theme)
+			Finally
+				theme.Dispose()
+			End Try
 		End If
            InitializeComponent()
            ' Must follow InitializeComponent, since it sets properties on designer-created
