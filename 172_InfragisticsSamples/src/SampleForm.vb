@@ -160,19 +160,18 @@ Public Class SampleForm
 	Private Sub ds_AggregateMeasure(sender As Object, e As AggregateMeasureEventArgs)
 		' we need to calculate average budet per player
 		If e.MeasureDescriptor.Name = "Budget" Then
-			' Example: two records with budgets 100 and 300 give 400 / 2 = 200. Both totals are
-			' Double, so an empty e.Items yields 0 / 0 = NaN rather than an exception.
+			' Example: two records with budgets 100 and 300 and 1 and 3 players give 400 / 4 = 100.
+			' Both totals are Double, so an empty e.Items yields 0 / 0 = NaN rather than an exception.
 			Dim totalBudget As Double = 0
 			Dim totalOfQuantities As Double = 0
 			For Each obj As Object In e.Items
 				Dim item As SportsData = TryCast(obj, SportsData)
 				If item IsNot Nothing Then
 					totalBudget += item.Budget
+					' The divisor is the number of players over all SportsData records; other
+					' items add nothing to either total.
+					totalOfQuantities += item.Players
 				End If
-				' The count grows for every item, including any that are not SportsData. Such
-				' items add nothing to the total but still enlarge the divisor. The result is a
-				' plain mean per record and is not weighted by Players.
-				totalOfQuantities += 1
 			Next obj
 			' calculate average unit price for the selected group
 			e.Value = totalBudget / totalOfQuantities
