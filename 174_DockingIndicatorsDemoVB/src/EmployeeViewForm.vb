@@ -113,9 +113,12 @@ Public Class EmployeeViewForm
     Private Sub InitExplorerBarAppearance()
         Dim selectionIndicatorImage As String = System.IO.Path.GetDirectoryName(Application.ExecutablePath) & "\..\Images\selectionIndicator.bmp"
 
-        If System.IO.File.Exists(selectionIndicatorImage) Then
+        If System.IO.File.Exists(selectionIndicatorImage) AndAlso Me.FirstItemInExplorerBar IsNot Nothing Then
 
-            Dim selectedImage = CType(Bitmap.FromFile(selectionIndicatorImage), Bitmap)
+            Dim selectedImage As Bitmap
+            Using fileImage = Bitmap.FromFile(selectionIndicatorImage)
+                selectedImage = New Bitmap(fileImage)
+            End Using
             Dim remaping = New ColorMap()
             remaping.OldColor = Color.Black
 
@@ -138,7 +141,9 @@ Public Class EmployeeViewForm
                 g.Dispose()
             End Try
 
+            Dim previousImage = TryCast(ultraExplorerBar1.ItemSettings.AppearancesSmall.CheckedAppearance.Image, Image)
             ultraExplorerBar1.ItemSettings.AppearancesSmall.CheckedAppearance.Image = selectedImage
+            If previousImage IsNot Nothing Then previousImage.Dispose()
         End If
     End Sub
 
