@@ -101,9 +101,8 @@ Public Class frmRTFDocument
 
                 ' EndIndex is taken as inclusive, hence the +1. For "a teh cat" with StartIndex 2
                 ' and EndIndex 4, "a " and " cat" are kept around the replacement.
-                RichTextBox1.Text = document.Substring(0, Me.lastClickedSpellingError.StartIndex) & _
-                              replacement & _
-                              document.Substring(Me.lastClickedSpellingError.EndIndex + 1)
+                RichTextBox1.Select(Me.lastClickedSpellingError.StartIndex, Me.lastClickedSpellingError.EndIndex + 1 - Me.lastClickedSpellingError.StartIndex)
+                RichTextBox1.SelectedText = replacement
         End Select
 
     End Sub
@@ -138,6 +137,10 @@ Public Class frmRTFDocument
                 RichTextBox1.SelectionColor = pickerTool.SelectedColor
             Case "Font"
                 Dim fontList As Infragistics.Win.UltraWinToolbars.FontListTool = CType(e.Tool, Infragistics.Win.UltraWinToolbars.FontListTool)
+                If RichTextBox1.SelectionFont Is Nothing Then
+                    RichTextBox1.SelectionFont = GetCurrentFontInfo()
+                    Exit Sub
+                End If
                 RichTextBox1.SelectionFont = New Font(fontList.Text, RichTextBox1.SelectionFont.Size, RichTextBox1.SelectionFont.Style)
             Case "Font Size"
                 Dim fontSizes As Infragistics.Win.UltraWinToolbars.ComboBoxTool
@@ -228,7 +231,6 @@ Public Class frmRTFDocument
     End Sub
 
     Private Sub Save(ByVal FileName As String)
-        Me.HasFileName = True
         Me.RichTextBox1.SaveFile(FileName)
         Dim FileInfo As New System.IO.FileInfo(FileName)
         Dim MainForm As frmMain
@@ -243,6 +245,7 @@ Public Class frmRTFDocument
             tempListTool.ListToolItems.Insert(0, FileInfo.FullName, FileInfo.Name)
         End If
         Me.Text = FileInfo.FullName
+        Me.HasFileName = True
     End Sub
 
     Private lastClickedSpellingError As Infragistics.Win.UltraWinSpellChecker.Error
