@@ -18,7 +18,7 @@ Public Class frmWhiteBoard
             Case "Save"
                 SaveDocument()
             Case "Copy"
-                Clipboard.SetDataObject(PictureBox1.Image)
+                Clipboard.SetDataObject(PictureBox1.Image, True)
             Case "Paste"
                 Dim tmpImage As Bitmap
                 tmpImage = Clipboard.GetDataObject.GetData(GetType(Bitmap))
@@ -26,8 +26,10 @@ Public Class frmWhiteBoard
                 If tmpImage Is Nothing Then Return
                 SetImage(tmpImage)
             Case "Clear"
+                If g IsNot Nothing Then g.Dispose()
                 g = Graphics.FromImage(ImageBuffer)
                 g.Clear(Color.White)
+                g.Dispose()
                 PictureBox1.Refresh()
         End Select
     End Sub
@@ -44,7 +46,6 @@ Public Class frmWhiteBoard
     End Sub
 
     Private Sub Save(ByVal FileName As String)
-        HasFileName = True
         PictureBox1.Image.Save(FileName)
         Dim tmpFileInfo As New FileInfo(FileName)
         Dim tmpMRUList As ListTool
@@ -57,6 +58,7 @@ Public Class frmWhiteBoard
         End If
         ' Later saves without a dialog use Text as the target path.
         Text = tmpFileInfo.FullName
+        HasFileName = True
     End Sub
 
     Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
@@ -71,6 +73,7 @@ Public Class frmWhiteBoard
         Try
             If StartingPoint.X = -1 Or StartingPoint.Y = -1 Then Return
 
+            If g IsNot Nothing Then g.Dispose()
             g = Graphics.FromImage(ImageBuffer)
             Dim tmpColorPickerTool As Infragistics.Win.UltraWinToolbars.PopupColorPickerTool
 
@@ -140,15 +143,19 @@ Public Class frmWhiteBoard
                 tmpBitmap = ImageBuffer.Clone()
             End If
 
+            Dim tmpOldBuffer As Bitmap = ImageBuffer
             ImageBuffer = New Bitmap(PictureBox1.Width, PictureBox1.Height)
+            If g IsNot Nothing Then g.Dispose()
             g = Graphics.FromImage(ImageBuffer)
             g.Clear(Color.White)
 
             If tmpBitmap IsNot Nothing Then
                 g.DrawImage(tmpBitmap, New Rectangle(0, 0, tmpBitmap.Width, tmpBitmap.Height))
+                tmpBitmap.Dispose()
             End If
 
             PictureBox1.Image = ImageBuffer
+            If tmpOldBuffer IsNot Nothing Then tmpOldBuffer.Dispose()
         End If
     End Sub
 
