@@ -31,7 +31,9 @@ Namespace Infragistics.Samples
             ' failing.
             Dim themeStream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
             If themeStream IsNot Nothing Then
-                Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
+                Using themeStream
+                    Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
+                End Using
             End If
 
             ' Calls the method to Initialize the form and its controls. 
