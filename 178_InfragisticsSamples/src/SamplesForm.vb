@@ -39,6 +39,8 @@ Partial Public Class SamplesForm
         ' The chart is created before the combos are filled so their SelectionChanged handlers
         ' find it; otherwise the Nothing guard skips the update.
         PieChart = CreatePieChart()
+        PieChart.LabelExtent = CDbl(utbLabelExtent.Value)
+        PieChart.LeaderLineMargin = CDbl(utbLeaderLineMargin.Value)
         cboLabelsPosition.DataSource = [Enum].GetValues(GetType(LabelsPosition))
         ' OutsideEnd is the only position that shows the leader-line controls.
         cboLabelsPosition.Value = LabelsPosition.OutsideEnd
