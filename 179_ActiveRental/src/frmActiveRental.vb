@@ -174,7 +174,7 @@ Public Class frmActiveRental
         With ulbRentals
             ' Define the list bar bounds.
             .SetBounds(ulbRentals.Location.X, ulbRentals.Location.Y, _
-                        RENTALS_LISTBAR_WIDTH, ulbRentals.Size.Width)
+                        RENTALS_LISTBAR_WIDTH, ulbRentals.Size.Height)
 
             ' Define an image background and an image background style.
             Dim bmpGroups As Bitmap = _
