@@ -365,7 +365,7 @@ Public Class frmMain
         Me.mnuViewStyle_VisualStudio2005.Checked = True
         ' OnMenuClick clears every view-style check first, so the item passed here is the one left
         ' checked and applied.
-        Me.OnMenuClick(Me.mnuViewStyle_Office2003, Nothing)
+        Me.OnMenuClick(Me.mnuViewStyle_VisualStudio2005, Nothing)
 
         Me.RefreshAppearance()
 
