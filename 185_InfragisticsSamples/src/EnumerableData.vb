@@ -37,6 +37,7 @@ Public Class EnumerableData
 	''' </summary>
 	Public Sub OnItemsCollectionChanged(sender As Object, e As NotifyCollectionChangedEventArgs)
 		RaiseEvent CollectionChanged(sender, e)
+		RaiseEvent CollectionChanged1(sender, e)
 	End Sub
 
 	Public Sub Add(ByVal item As DataStockPoint)
