@@ -34,7 +34,10 @@ Partial Public Class SampleForm
 
 	Private Sub OnFormLoaded(ByVal sender As System.Object, ByVal e As EventArgs)
 		Dim theme As Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-		If Not theme Is Nothing Then StyleManager.Load(theme)
+		If Not theme Is Nothing Then
+			StyleManager.Load(theme)
+			theme.Dispose()
+		End If
 
 		InitializeForm()
 
