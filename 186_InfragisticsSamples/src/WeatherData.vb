@@ -17,7 +17,7 @@ Public Class WeatherData
            ' values not derived from Dates, and Average is set directly rather than computed from
            ' High and Low.
            Add(New DataItem() With {.DayOfMonth = 1, .Label = "Thursday", .Dates = DateTime.Today, .High = 59, .Low = 46, .Average = 52.5})
-           Add(New DataItem() With {.DayOfMonth = 2, .Label = "Friday", .Dates = DateTime.Today.AddDays(1), .High = 74, .Low = 43, .Average = 52.5})
+           Add(New DataItem() With {.DayOfMonth = 2, .Label = "Friday", .Dates = DateTime.Today.AddDays(1), .High = 74, .Low = 43, .Average = 58.5})
            Add(New DataItem() With {.DayOfMonth = 3, .Label = "Saturday", .Dates = DateTime.Today.AddDays(2), .High = 68, .Low = 46, .Average = 57})
            Add(New DataItem() With {.DayOfMonth = 4, .Label = "Sunday", .Dates = DateTime.Today.AddDays(3), .High = 78, .Low = 57, .Average = 67.5})
            Add(New DataItem() With {.DayOfMonth = 5, .Label = "Monday", .Dates = DateTime.Today.AddDays(4), .High = 83, .Low = 64, .Average = 73.5})
@@ -27,7 +27,7 @@ Public Class WeatherData
            Add(New DataItem() With {.DayOfMonth = 9, .Label = "Friday", .Dates = DateTime.Today.AddDays(8), .High = 85, .Low = 59, .Average = 72})
            Add(New DataItem() With {.DayOfMonth = 10, .Label = "Saturday", .Dates = DateTime.Today.AddDays(9), .High = 76, .Low = 54, .Average = 65})
            Add(New DataItem() With {.DayOfMonth = 11, .Label = "Sunday", .Dates = DateTime.Today.AddDays(10), .High = 75, .Low = 63, .Average = 69})
-           Add(New DataItem() With {.DayOfMonth = 12, .Label = "Monday", .Dates = DateTime.Today.AddDays(11), .High = 83, .Low = 63, .Average = 78})
+           Add(New DataItem() With {.DayOfMonth = 12, .Label = "Monday", .Dates = DateTime.Today.AddDays(11), .High = 83, .Low = 63, .Average = 73})
            Add(New DataItem() With {.DayOfMonth = 13, .Label = "Tuesday", .Dates = DateTime.Today.AddDays(12), .High = 79, .Low = 54, .Average = 66.5})
            Add(New DataItem() With {.DayOfMonth = 14, .Label = "Wednesday", .Dates = DateTime.Today.AddDays(13), .High = 82, .Low = 66, .Average = 74})
        End Sub
