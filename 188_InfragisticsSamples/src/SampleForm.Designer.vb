@@ -175,7 +175,7 @@ Partial Class SampleForm
         LinearGraphRange1.Name = "Range1"
         LinearGraphRange1.StartValue = 0.0R
         LinearGraphRange2.EndValue = 20.0R
-        LinearGraphRange2.Name = "Range1"
+        LinearGraphRange2.Name = "Range2"
         LinearGraphRange2.StartValue = 15.0R
         LinearGraphRange3.EndValue = 25.0R
         LinearGraphRange3.Name = "Range3"
