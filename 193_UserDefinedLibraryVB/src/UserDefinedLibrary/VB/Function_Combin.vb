@@ -96,9 +96,14 @@ Public Class Function_Combin
             Return New UltraCalcValue(New UltraCalcErrorValue(UltraCalcErrorCode.Num, "The number of items chosen must be less than the number of items and they must both be positive"))
         End If
 
-        ' The falling product of Number_chosen terms is divided by Number_chosen factorial, e.g.
-        ' 5*4 / 2! = 10; "/" yields a Double.
-        result = New UltraCalcValue(Factorial(value2, value1) / Factorial(value1))
+        ' The falling product of Number_chosen terms is divided by Number_chosen factorial one term
+        ' at a time, e.g. 4/1 * 5/2 = 10; the result is a Double.
+        Dim terms As Long = Math.Min(value1, value2 - value1)
+        Dim combinations As Double = 1
+        For i As Long = 1 To terms
+            combinations = combinations * (value2 - terms + i) / i
+        Next
+        result = New UltraCalcValue(combinations)
 
         Return (result)
 
