@@ -70,6 +70,9 @@ Public Partial Class SampleForm
             If Me.PanelCenter.ClientArea.Controls.Count > 0 Then
                 Me.PanelCenter.ClientArea.Controls.Clear()
             End If
+            If Not (Me.DataChart Is Nothing) Then
+                Me.DataChart.Dispose()
+            End If
 
             ' The value must match a Case label in CreateChart; any other name yields a chart with
             ' axes but no series.
