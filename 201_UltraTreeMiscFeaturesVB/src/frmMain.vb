@@ -149,12 +149,12 @@ Public Class frmMain
         Dim screen As System.Windows.Forms.Screen = System.Windows.Forms.Screen.FromRectangle(New System.Drawing.Rectangle(Me.Location, Me.Size))
 
         Dim borderDistanceMain As Integer = Me.Location.X + Me.Width
-        Dim screenWidth As Integer = screen.Bounds.Width
+        Dim screenWidth As Integer = screen.Bounds.Right
 
-        ' Opens the panel just right of this form when that edge is left of the screen width.
-        ' Example: X 100 + Width 800 = 900 < 1920 gives (900, Y). Otherwise the panel opens over
-        ' the form.
-        If borderDistanceMain < screenWidth Then
+        ' Opens the panel just right of this form when the whole panel fits before the screen's
+        ' right edge. Example: X 100 + Width 800 = 900, and 900 + panel width <= 1920 gives (900, Y).
+        ' Otherwise the panel opens over the form.
+        If borderDistanceMain + cp.Width <= screenWidth Then
             cp.ShowMe(Me, ultraTree1, feature, New Point(borderDistanceMain, Me.Location.Y))
         Else
             cp.ShowMe(Me, ultraTree1, feature, Me.Location)
