@@ -28,10 +28,11 @@ Partial Public Class SampleForm
 
         ' A missing theme resource only leaves the form unstyled; loading is skipped when the
         ' stream is Nothing.
-        Dim strm As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If strm IsNot Nothing Then
-            Win.AppStyling.StyleManager.Load(strm)
-        End If
+        Using strm As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If strm IsNot Nothing Then
+                Win.AppStyling.StyleManager.Load(strm)
+            End If
+        End Using
         ' InitializeForm sets the slider values before DataChart exists, so the ValueChanged
         ' handlers must stay attached after the chart is created. Attached earlier, they would
         ' read Me.DataChart.Axes while it is Nothing.
