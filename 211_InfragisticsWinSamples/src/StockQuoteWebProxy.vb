@@ -67,6 +67,7 @@ Public Class StockQuoteWebProxy : Inherits SoapHttpClientProtocol
 
     Private _symbol As String = String.Empty
     Private _requestPending As Boolean = False
+    Private _requestsOutstanding As Integer = 0
 
     ''' <summary>
     ''' Constructor for the SoapHttpClientProtocol
@@ -107,16 +108,22 @@ Public Class StockQuoteWebProxy : Inherits SoapHttpClientProtocol
 
         ' The flag is set before sending, so any call made before completion is rejected.
         _requestPending = True
+        _requestsOutstanding += 1
         Me.InvokeAsync("GetQuote", New Object() {Me._symbol}, Me.GetQuoteOperationCompleted, userState)
         Return True
     End Function
 
     Private Sub OnGetQuoteOperationCompleted(ByVal arg As Object)
         ' The flag is cleared before QuoteCompleted is raised, so a handler can start the next
-        ' request.
-        _requestPending = False
-
+        ' request. A cancelled request completing while a later one still runs leaves it set.
         Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
+        If _requestsOutstanding > 0 Then
+            _requestsOutstanding -= 1
+        End If
+        If Not invokeArgs.Cancelled OrElse _requestsOutstanding = 0 Then
+            _requestPending = False
+        End If
+
         RaiseEvent QuoteCompleted(Me, New QuoteCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
     End Sub
 
