@@ -527,6 +527,12 @@ Public Class StockWatcher
                 ' Show the data history form
                 e.CloseWindow = False
 
+                ' If the dialog is already open, bring it to the front instead of creating another
+                If (Me.dataHistoryForm IsNot Nothing) Then
+                    Me.dataHistoryForm.Activate()
+                    Exit Sub
+                End If
+
                 ' Create the dialog and show it
                 Me.dataHistoryForm = New frmDataHistory(Me.DataHistory)
 
