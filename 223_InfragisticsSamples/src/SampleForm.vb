@@ -37,6 +37,7 @@ Public Class SampleForm
         ' With no theme stream, default styling is kept.
         If theme IsNot Nothing Then
             Infragistics.Win.AppStyling.StyleManager.Load(theme)
+            theme.Dispose()
         End If
 
         ' Initialize form.
