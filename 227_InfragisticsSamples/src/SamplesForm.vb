@@ -90,6 +90,7 @@ Partial Public Class SamplesForm
         gauge.MaximumValue = 100.0
         gauge.Value = 0.0
         gauge.LabelExtent = 0.7
+        gauge.LabelInterval = 10.0
         gauge.BackingStrokeThickness = 4.0
         gauge.BackingOutline = New Win.DataVisualization.SolidColorBrush(Color.FromArgb(255, 39, 136, 177))
 
