@@ -231,6 +231,7 @@ Public Class frmMain
 					Dim listGroup As UltraWinListView.UltraListViewGroup = listView.Groups(key)
 
 					' Add specific files (pending file extension filter search) pertaining to current directory to listView.
+					Dim startCount As Integer = listView.Items.Count
 					Dim i2 As Integer
 					For i2 = 0 To files.Length - 1
 
@@ -263,7 +264,7 @@ Public Class frmMain
 
 					Next i2
 
-					Dim fileCount As Integer = listView.Items.Count
+					Dim fileCount As Integer = listView.Items.Count - startCount
 					' The singular word is used only for exactly one.
 					Dim fileText As String = CStr(IIf(fileCount = 1, My.Resources.Resources.FileLC, My.Resources.Resources.Files))
 
