@@ -10,7 +10,11 @@ Partial Public Class SamplesForm
         'Load the theme if the theme file is exists
         Dim t As System.IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
         ' The theme is optional; when no stream is found, the default look stays.
-        If t IsNot Nothing Then Win.AppStyling.StyleManager.Load(t)
+        If t IsNot Nothing Then
+            Using t
+                Win.AppStyling.StyleManager.Load(t)
+            End Using
+        End If
 
         Me.InitializeForm()
 
