@@ -128,11 +128,12 @@ Public Class frmMain
         'If all is well save the workbook to the path on disk.
         If Not workbook Is Nothing AndAlso saveDialog.ShowDialog = System.Windows.Forms.DialogResult.OK Then
             Try
-                Dim workbookStream As Stream = saveDialog.OpenFile()
+                Using workbookStream As Stream = saveDialog.OpenFile()
 
-                workbook.Save(workbookStream)
+                    workbook.Save(workbookStream)
 
-                workbookStream.Close()
+                    workbookStream.Close()
+                End Using
             Catch exc As IOException
                 MessageBox.Show(exc.Message)
             End Try
@@ -144,6 +145,7 @@ Public Class frmMain
                 Process.Start(saveDialog.FileName)
             Catch exc As Exception
                 Dim messageText As String = String.Format(ColorModel_SaveException, exc.Message)
+                MessageBox.Show(messageText)
             End Try
         End If
     End Sub
