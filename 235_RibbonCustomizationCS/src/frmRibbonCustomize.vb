@@ -107,16 +107,19 @@ Public Partial Class frmRibbonCustomize
         ' New, Open and Save take their small appearance from the large image list, at indices 1
         ' to 3.
         newTool.SharedProps.AppearancesSmall.Appearance.Image = imageListLarge.Images(1)
+        newTool.SharedProps.AppearancesLarge.Appearance.Image = imageListLarge.Images(1)
 
         Dim openTool As New ButtonTool("Open")
         ultraToolbarsManager1.Tools.Add(openTool)
         openTool.SharedProps.Caption = rm.GetString("Open")
         openTool.SharedProps.AppearancesSmall.Appearance.Image = imageListLarge.Images(2)
+        openTool.SharedProps.AppearancesLarge.Appearance.Image = imageListLarge.Images(2)
 
         Dim saveTool As New ButtonTool("Save")
         ultraToolbarsManager1.Tools.Add(saveTool)
         saveTool.SharedProps.Caption = rm.GetString("Save")
         saveTool.SharedProps.AppearancesSmall.Appearance.Image = imageListLarge.Images(3)
+        saveTool.SharedProps.AppearancesLarge.Appearance.Image = imageListLarge.Images(3)
 
         ' LeftAlign
         Dim leftAlignTool As New StateButtonTool("LeftAlign")
@@ -173,8 +176,8 @@ Public Partial Class frmRibbonCustomize
         Dim newTool As ToolBase = largeToolsGroup.Tools.AddTool("New")
         Dim openTool As ToolBase = largeToolsGroup.Tools.AddTool("Open")
         Dim saveTool As ToolBase = largeToolsGroup.Tools.AddTool("save")
-        ' Large size only applies when a large image is set. These three get their images through
-        ' the small appearance.
+        ' Large size only applies when a large image is set. These three get their large images
+        ' in CreateTools.
         newTool.InstanceProps.PreferredSizeOnRibbon = RibbonToolSize.Large
 
         openTool.InstanceProps.PreferredSizeOnRibbon = RibbonToolSize.Large
@@ -272,10 +275,12 @@ Public Partial Class frmRibbonCustomize
 
 
     Private Sub chkAddCustomTab_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAddCustomTab.CheckedChanged
+        RemoveHandler ultraRibbonCustomizationProvider1.BeforeCustomizationDialogDisplayed, AddressOf ultraRibbonCustomizationProvider1_BeforeCustomizationDialogDisplayed
         AddHandler ultraRibbonCustomizationProvider1.BeforeCustomizationDialogDisplayed, AddressOf ultraRibbonCustomizationProvider1_BeforeCustomizationDialogDisplayed
     End Sub
 
     Private Sub chkTabOrientation_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTabOrientation.CheckedChanged
+        RemoveHandler ultraRibbonCustomizationProvider1.BeforeCustomizationDialogDisplayed, AddressOf ultraRibbonCustomizationProvider1_BeforeCustomizationDialogDisplayed
         AddHandler ultraRibbonCustomizationProvider1.BeforeCustomizationDialogDisplayed, AddressOf ultraRibbonCustomizationProvider1_BeforeCustomizationDialogDisplayed
     End Sub
 
