@@ -43,6 +43,7 @@ Public Class SampleForm
         ' When the theme resource is not found, the form keeps its default styling.
         If (stream IsNot Nothing) Then
             StyleManager.Load(stream)
+            stream.Dispose()
         End If
 
         ' This call is required by the designer.
