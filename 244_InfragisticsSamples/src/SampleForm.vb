@@ -10,7 +10,9 @@ Public Class SampleForm
         If aStream IsNot Nothing Then
             ' Loaded before InitializeComponent so the theme is already in place when the controls
             ' are created.
-            Infragistics.Win.AppStyling.StyleManager.Load(aStream)
+            Using aStream
+                Infragistics.Win.AppStyling.StyleManager.Load(aStream)
+            End Using
         End If
 
         ' This call is required by the Windows Form Designer.
