@@ -41,7 +41,11 @@ Public Class SampleForm
 		Dim resource As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
 		' The theme is optional: when no stream is found, the form keeps its default styling.
 		If resource IsNot Nothing Then
-			Infragistics.Win.AppStyling.StyleManager.Load(resource)
+			Try
+				Infragistics.Win.AppStyling.StyleManager.Load(resource)
+			Finally
+				resource.Dispose()
+			End Try
 		End If
 		' Add any initialization after the InitializeComponent() call.
 		InitializeComponent()
