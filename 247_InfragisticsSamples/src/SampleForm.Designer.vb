@@ -200,7 +200,7 @@ Partial Class SampleForm
         'eanUpcBarcode
         '
         resources.ApplyResources(Me.eanUpcBarcode, "eanUpcBarcode")
-        Me.eanUpcBarcode.CodeType = Infragistics.Controls.Barcodes.EanUpcCodeType.Isbn
+        Me.eanUpcBarcode.CodeType = Infragistics.Controls.Barcodes.EanUpcCodeType.UpcA
         Me.eanUpcBarcode.Data = "12345678901"
         Me.eanUpcBarcode.ErrorMessageText = Nothing
         Me.eanUpcBarcode.Name = "eanUpcBarcode"
