@@ -449,8 +449,9 @@ Partial Public Class SampleForm
         Public Shared Function GenerateDataPoint() As DynamicDataPoint
             ' Data must hold at least one point; the new point continues from the last one.
             Dim lastDataPoint = Data(Data.Count - 1)
-            lastDataPoint.Item = Data.Count
-            Return GenerateDataPoint(lastDataPoint)
+            Dim newDataPoint = GenerateDataPoint(lastDataPoint)
+            newDataPoint.Item = Data.Count
+            Return newDataPoint
         End Function
 
         Public Shared Function GenerateData() As List(Of DynamicDataPoint)
