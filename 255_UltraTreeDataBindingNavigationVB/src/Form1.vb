@@ -254,7 +254,7 @@ Public Class Form1
         '
         ' Only show expansion indicators for child nodes that have children.
         '
-        Me.ultraTreePassengers.Override.ShowExpansionIndicator = Infragistics.Win.UltraWinTree.ShowExpansionIndicator.CheckOnExpand
+        Me.ultraTreePassengers.Override.ShowExpansionIndicator = Infragistics.Win.UltraWinTree.ShowExpansionIndicator.CheckOnDisplay
 
         '
         ' Only show expansion indicators for child nodes that have children.
