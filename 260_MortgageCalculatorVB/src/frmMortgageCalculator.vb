@@ -369,6 +369,13 @@ Public Class frmMortgageCalculator
             ' Interest for one period is charged on the balance left after the previous
             ' payment, using the per-period rate.
             Dim interest As Decimal = principal * monthlyInterest
+            ' A payment that does not exceed the interest never reduces the balance, so no
+            ' schedule can be built from it.
+            If payment <= interest Then
+                MessageBox.Show(Me, resourceManager.GetString("GenerateScheduleErrorDescription"), resourceManager.GetString("GenerateScheduleErrorTitle"))
+                Me.PaymentDataTable.Rows.Clear()
+                Return
+            End If
             ' The final payment shrinks to exactly the balance plus its interest, so the
             ' balance ends at 0 instead of going negative. The loop below stops only once the
             ' balance is no longer above zero.
