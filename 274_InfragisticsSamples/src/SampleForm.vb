@@ -77,6 +77,7 @@ Partial Public Class SampleForm
             If Me.cmbSeriesTypes.SelectedItem.DataValue.ToString() = "BarSeries" Then
                 ' A new bar chart is built every time BarSeries is chosen, replacing any earlier
                 ' instance.
+                If Me.BarChart IsNot Nothing Then Me.BarChart.Dispose()
                 Me.BarChart = CreateBarChart(data)
                 ' Clearing the panel takes DataChart off screen. LoadSeries adds it back when
                 ' another type is picked.
