@@ -65,6 +65,9 @@ Partial Public Class SampleForm
             If PanelCenter.ClientArea.Controls.Count > 0 Then
                 ' Removes the previous chart so that only the newly built one fills the panel.
                 PanelCenter.ClientArea.Controls.Clear()
+                If DataChart IsNot Nothing Then
+                    DataChart.Dispose()
+                End If
             End If
 
             ' The item's value must equal one of the Case strings in CreateChart, or the new chart
