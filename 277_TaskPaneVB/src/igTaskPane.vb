@@ -42,7 +42,7 @@ Public Class igTaskPane
         Me.explorerBar.Appearance.BackGradientStyle = Infragistics.Win.GradientStyle.None
 
 
-        Me.explorerBar.GroupSettings.Style = GroupStyle.LargeImages
+        Me.explorerBar.GroupSettings.Style = GroupStyle.SmallImagesWithText
         'Give each group header a plain control colored, bold title
         'and a 3D header button.
         Me.explorerBar.GroupSettings.AppearancesSmall.HeaderAppearance.BackColor = SystemColors.Control
