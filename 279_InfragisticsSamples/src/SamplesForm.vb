@@ -64,8 +64,8 @@ Public Class SamplesForm
             Dim g4 As UltraGridGroup
             g4 = AddGroup("CarDetails")
             InitializeColumn(band.Columns("Brand"), g4, 0)
-            InitializeColumn(band.Columns("Model"), g4, 0)
-            InitializeColumn(band.Columns("Year"), g4, 0)
+            InitializeColumn(band.Columns("Model"), g4, 1)
+            InitializeColumn(band.Columns("Year"), g4, 2)
             ' With no parent group, SalesDate stays outside every header group.
             InitializeColumn(band.Columns("SalesDate"), Nothing, 0)
             '' call the method to calculate extent of each column in the rowgroup
