@@ -67,6 +67,9 @@ Public Class UsingIRibbonCustomizationProvider
 
             ' Add the Customization control on the client area of ultraPanel
             ' where the end-user will customize the UltraToolbarsManager.Ribbon
+            For i As Integer = Me.ultraPanel2.ClientArea.Controls.Count - 1 To 0 Step -1
+                Me.ultraPanel2.ClientArea.Controls(i).Dispose()
+            Next
             Me.ultraPanel2.ClientArea.Controls.Clear()
             ' Clearing first keeps a single customization control in the panel when the dialog is
             ' shown more than once.
@@ -78,6 +81,7 @@ Public Class UsingIRibbonCustomizationProvider
             ' Index 1 is the "NoneStockModify" item, so options start at 0; the other set is
             ' disabled because its handler writes to the other control.
             Me.ultraOptionSet1.CheckedIndex = 1
+            rbCustoControl.StockItemModificationOptions = CType(0, StockItemModificationOption)
 
             ' Disable the "Stock Items" Modification set of UItem 
             ' Ribbon Customization settings for the QAT
@@ -89,6 +93,9 @@ Public Class UsingIRibbonCustomizationProvider
 
             ' Add the Customization control on the client area of ultraPanel
             ' where the end-user will customize the UltraToolbarsManager.QAT
+            For i As Integer = Me.ultraPanel2.ClientArea.Controls.Count - 1 To 0 Step -1
+                Me.ultraPanel2.ClientArea.Controls(i).Dispose()
+            Next
             Me.ultraPanel2.ClientArea.Controls.Clear()
             Me.ultraPanel2.ClientArea.Controls.Add(qatCustControl)
 
@@ -96,6 +103,7 @@ Public Class UsingIRibbonCustomizationProvider
             ' settings for the QAT and check its second option
             Me.ultraOptionSet2.Enabled = True
             Me.ultraOptionSet2.CheckedIndex = 1
+            qatCustControl.StockItemModificationOptions = CType(0, StockItemModificationOption)
 
             ' Disable the "Stock Items" Modification set of UItem 
             ' Ribbon Customization settings for the Ribbon
