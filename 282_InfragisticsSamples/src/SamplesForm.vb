@@ -69,7 +69,13 @@ Public Partial Class SamplesForm
         If legendTypes IsNot Nothing Then
 
             If Me.PanelCenter.ClientArea.Controls.Count > 0 Then
-                ' Removes the previous chart so only the newly built one fills the center panel.
+                ' Removes and releases the previous chart and legend so only the newly built ones remain.
+                For i As Integer = Me.PanelCenter.ClientArea.Controls.Count - 1 To 0 Step -1
+                    Me.PanelCenter.ClientArea.Controls(i).Dispose()
+                Next
+                For i As Integer = Me.pnlLegend.Controls.Count - 1 To 0 Step -1
+                    Me.pnlLegend.Controls(i).Dispose()
+                Next
                 Me.PanelCenter.ClientArea.Controls.Clear()
             End If
 
