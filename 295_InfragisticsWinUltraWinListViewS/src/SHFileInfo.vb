@@ -11,9 +11,9 @@ Friend Structure SHFILEINFO
     Public hIcon As IntPtr ' : icon
     Public iIcon As IntPtr ' : icoIndex
     Public dwAttributes As Integer ' : SFGAO_ flags
-    <MarshalAs(UnmanagedType.LPTStr)> _
+    <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=260)> _
     Public szDisplayName As String
-    <MarshalAs(UnmanagedType.LPTStr)> _
+    <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=80)> _
     Public szTypeName As String
 
 End Structure 'SHFILEINFO
