@@ -769,6 +769,10 @@ Public Class frmMain
 			' Enumerate subfolders
 			Me.PopulateChildFolders(node)
 
+			If Not selectNode Then
+				Return
+			End If
+
 			' Display files and subfolders in listview control
 			Me.PopulateListView(node)
 
@@ -922,6 +926,7 @@ Public Class frmMain
 				' Delete the item
 				If MessageBox.Show(My.Resources.DeleteMessage, My.Resources.WarningTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = DialogResult.Yes Then
 					Dim selectedItems As UltraListViewSelectedItemsCollection = Me.lvwFiles.SelectedItems
+					Dim isCurrentSelected As Boolean = currentItem.IsSelected
 
 					' Walks the selection backwards because removing an item shrinks the
 					' selected collection.
@@ -933,7 +938,9 @@ Public Class frmMain
 						End If
 					Next itemIndex
 
-					Me.lvwFiles.Items.Remove(currentItem)
+					If Not isCurrentSelected AndAlso CBool(Me.FileSystemSupport.DeleteFileSystemObject(currentItem)) Then
+						Me.lvwFiles.Items.Remove(currentItem)
+					End If
 				End If
 			ElseIf menuItem.Text = My.Resources.Rename Then
 				currentItem.BeginEdit()
@@ -1030,9 +1037,7 @@ Public Class frmMain
 
 				' Set cancel to True
 				e.Cancel = True
-			End If
-
-			If folder IsNot Nothing OrElse file IsNot Nothing Then
+			ElseIf folder IsNot Nothing OrElse file IsNot Nothing Then
 				' ApplyChanges takes the result of RenameFileSystemObject, so the item shows
 				' the new text only when that call reports success.
 				e.ApplyChanges = CBool(Me.FileSystemSupport.RenameFileSystemObject(e.Item, e.Editor.CurrentEditText))
