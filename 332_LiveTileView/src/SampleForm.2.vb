@@ -37,6 +37,7 @@ Namespace LiveTileView
             Dim theme As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
             If theme IsNot Nothing Then
                 StyleManager.Load(theme)
+                theme.Dispose()
             End If
 
             Me.InitializeComponent()
@@ -187,8 +188,8 @@ Namespace LiveTileView
                         staticTile.DefaultView.Image.Scale180Percent.Image = Me.GetImage("photos-135x135")
                         staticTile.DefaultView.Image.Scale80Percent.Image = Me.GetImage("photos-60x60")
                         staticTile.SmallImage.Scale100Percent.Image = Me.GetImage("photos-40x40")
-                        staticTile.SmallImage.Scale140Percent.Image = Me.GetImage("photos-40x40")
-                        staticTile.SmallImage.Scale180Percent.Image = Me.GetImage("photos-56x56")
+                        staticTile.SmallImage.Scale140Percent.Image = Me.GetImage("photos-" & Icon140Pct)
+                        staticTile.SmallImage.Scale180Percent.Image = Me.GetImage("photos-" & Icon180Pct)
                         staticTile.SmallImage.Scale80Percent.Image = Me.GetImage("photos-32x32")
                 End Select
 
