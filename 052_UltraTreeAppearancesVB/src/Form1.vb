@@ -358,9 +358,10 @@ Public Class Form1
     Private Sub AppearanceTree_AfterCheck(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinTree.NodeEventArgs) _
         Handles AppearanceTree.AfterCheck
 
-        ' The Nodes Collection and Single Node cases read ActiveNode, and the whole block is
-        ' skipped while no display node is active.
-        If Not Me.DisplayTree.ActiveNode Is Nothing Then
+        ' The Nodes Collection and Single Node cases read ActiveNode, and the block is skipped
+        ' for them while no display node is active.
+        If Not Me.DisplayTree.ActiveNode Is Nothing OrElse _
+            (e.TreeNode.Parent.Parent.Key <> "Nodes Collection" AndAlso e.TreeNode.Parent.Parent.Key <> "Single Node") Then
 
             Dim overrideToModify As Infragistics.Win.UltraWinTree.Override
 
