@@ -81,6 +81,9 @@ Public Partial Class WhiteBoardForm
 		' For example, "C:\pics\sketch.bmp" gives start 8 and last 14, returning "sketch".
 		Dim start As Integer = FileName.LastIndexOf("\") + 1
 		Dim last As Integer = FileName.LastIndexOf(".")
+		If last < start Then
+			last = FileName.Length
+		End If
 		Return FileName.Substring(start, last - start)
 	End Function
 
@@ -118,6 +121,8 @@ Public Partial Class WhiteBoardForm
 					colorPicker = CType(ultraToolbarsManager1.Tools("ForeColor"), Infragistics.Win.UltraWinToolbars.PopupColorPickerTool)
 				ElseIf e.Button = System.Windows.Forms.MouseButtons.Right Then
 					colorPicker = CType(ultraToolbarsManager1.Tools("Secondary Color"), Infragistics.Win.UltraWinToolbars.PopupColorPickerTool)
+				Else
+					Exit Sub
 				End If
 
 			Else
