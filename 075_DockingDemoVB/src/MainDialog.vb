@@ -145,7 +145,7 @@ Public Partial Class MainDialog
             Dim fileName As String = saveFileDialog1.FileName
             Dim stream As FileStream = Nothing
             Try
-                stream = New FileStream(fileName, FileMode.OpenOrCreate, FileAccess.ReadWrite, FileShare.None)
+                stream = New FileStream(fileName, FileMode.Create, FileAccess.ReadWrite, FileShare.None)
                 Me.ultraDockManager1.SaveAsXML(stream)
             Catch ex As Exception
                 MessageBox.Show(Me, ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -158,7 +158,7 @@ Public Partial Class MainDialog
     End Sub
 
     ''' <summary>
-    ''' Errors from opening or parsing are discarded, and the current layout is kept only as far as
+    ''' Errors from opening or parsing are shown in a message box, and the current layout is kept only as far as
     ''' LoadFromXML left it.
     ''' </summary>
     Private Sub menuItemLoadLayout_Click(ByVal sender As Object, ByVal e As EventArgs) Handles menuItemLoadLayout.Click
@@ -168,7 +168,8 @@ Public Partial Class MainDialog
             Try
                 stream = New FileStream(fileName, FileMode.Open, FileAccess.Read, FileShare.Read)
                 Me.ultraDockManager1.LoadFromXML(stream)
-            Catch
+            Catch ex As Exception
+                MessageBox.Show(Me, ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Finally
                 If Not (stream Is Nothing) Then
                     stream.Close()
