@@ -82,8 +82,8 @@ Partial Public Class FormToolBarFilterSamples
            ' This is called directly because selecting a tab that is already selected raises no
            ' change event, and the label would otherwise stay unset.
            InitSample("drawBasic")
-           ' This starts the shared cueTimer. For the next 2000 ms the draw checkboxes ignore
-           ' changes, because their handlers only act when no cue timer is running.
+           ' This starts the shared cueTimer. For the next 2000 ms the draw checkboxes show no
+           ' cue, because their handlers only start a cue when no cue timer is running.
            InitToolSeparatorSample()
        End Sub
 
@@ -100,6 +100,8 @@ Partial Public Class FormToolBarFilterSamples
                    ResetToolBarsManagerDrawFilter()
                    ResetToolBarsManagerCreationFilter()
                Case Me.tabControlDraw.Name
+                   checkBoxToolSeparatorDrawFilter.Checked = False
+                   checkBoxLogoDrawFilter.Checked = False
                    ResetToolBarsManagerDrawFilter()
                Case Me.tabControlCreation.Name
                    ResetToolBarsManagerCreationFilter()
