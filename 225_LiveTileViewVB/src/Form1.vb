@@ -179,6 +179,7 @@ Partial Public Class Form1
 			Dim myTile = TryCast(e.Tile, StaticTile)
 			If myTile IsNot Nothing Then
 				Dim nameOfImage As String = String.Empty
+				Dim oldImages As Image() = {myTile.DefaultView.Image.Scale100Percent.Image, myTile.DefaultView.Image.Scale140Percent.Image, myTile.DefaultView.Image.Scale180Percent.Image, myTile.DefaultView.Image.Scale80Percent.Image, myTile.SmallImage.Scale100Percent.Image, myTile.SmallImage.Scale140Percent.Image, myTile.SmallImage.Scale180Percent.Image, myTile.SmallImage.Scale80Percent.Image}
 				Select Case _photoSwitch
 					' result is always True here, so this branch runs when _photoSwitch is True
 					' and the False branch runs otherwise.
@@ -215,6 +216,9 @@ Partial Public Class Form1
 						myTile.SmallImage.Scale80Percent.Image = New Bitmap(ImagePath & nameOfImage & Size32X32 & ImageExt)
 
 				End Select
+				For Each oldImage As Image In oldImages
+					If oldImage IsNot Nothing Then oldImage.Dispose()
+				Next
 				' Flips after each click, so Photos clicks alternate between the single Caribbean
 				' bitmap and the photos- set.
 				_photoSwitch = Not _photoSwitch
