@@ -191,7 +191,7 @@ Public Class MedicalData
 	Public ReadOnly Property FemaleSilhouette() As Object
 		Get
 			If imagePicFemale Is Nothing Then
-				Using imageStream As Stream = GetType(frmMain).[Module].Assembly.GetManifestResourceStream(GetType(frmMain), "sil-male.png")
+				Using imageStream As Stream = GetType(frmMain).[Module].Assembly.GetManifestResourceStream(GetType(frmMain), "sil-female.png")
 					Using loaded As Image = Image.FromStream(imageStream)
 						imagePicFemale = New Bitmap(loaded)
 					End Using
