@@ -15,11 +15,13 @@ namespace Appointments
         static void Main()
         {
             //Apply a custom theme during your app start-up
-            Stream theme = ResourceManager.GetTheme("SampleBrowser.isl", null);
-            // The theme resource may be absent, so it is loaded only when found, and before
-            // SampleForm is created.
-            if (theme != null)
-                StyleManager.Load(theme);
+            using (Stream theme = ResourceManager.GetTheme("SampleBrowser.isl", null))
+            {
+                // The theme resource may be absent, so it is loaded only when found, and before
+                // SampleForm is created.
+                if (theme != null)
+                    StyleManager.Load(theme);
+            }
             Application.EnableVisualStyles();
             // This must run before any window is created, or WinForms throws
             // InvalidOperationException.

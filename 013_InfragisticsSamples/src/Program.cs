@@ -15,8 +15,10 @@ namespace Infragistics.Samples
 		static void Main()
 		{
 			// The theme is optional; when it isn't found the form keeps its default look.
-			Stream themeFile = ResourceManager.GetTheme("SampleBrowser.isl", null);
-			if (themeFile != null) StyleManager.Load(themeFile);
+			using (Stream themeFile = ResourceManager.GetTheme("SampleBrowser.isl", null))
+			{
+				if (themeFile != null) StyleManager.Load(themeFile);
+			}
 			Application.EnableVisualStyles();
 			// This must run before any window is created.
 			Application.SetCompatibleTextRenderingDefault(false);

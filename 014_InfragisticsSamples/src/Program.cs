@@ -14,8 +14,10 @@ namespace Infragistics.Samples
         static void Main()
         {
 			// Only remove the following code if you are not using an Infragistics theme.
-			System.IO.Stream themeStream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl");
-			if (themeStream != null) Infragistics.Win.AppStyling.StyleManager.Load(themeStream);
+			using (System.IO.Stream themeStream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl"))
+			{
+				if (themeStream != null) Infragistics.Win.AppStyling.StyleManager.Load(themeStream);
+			}
 
             // Both calls must come before any window is created; the second one throws otherwise.
             System.Windows.Forms.Application.EnableVisualStyles();

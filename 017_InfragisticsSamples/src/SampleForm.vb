@@ -22,10 +22,11 @@ Partial Public Class SampleForm
 
 	Private Sub Form1Load(ByVal sender As Object, ByVal e As EventArgs)
 		' With no theme resource, the default styling stays.
-		Dim theme = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-		If theme IsNot Nothing Then
-			StyleManager.Load(theme)
-		End If
+		Using theme = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+			If theme IsNot Nothing Then
+				StyleManager.Load(theme)
+			End If
+		End Using
 
 		InitializeForm()
 

@@ -200,7 +200,13 @@ namespace ChartSamplesExplorerCS
         /// </summary>
         private void LoadSamplesNavigationTree()
         {
+            System.Collections.Generic.List<UltraExplorerBarContainerControl> oldPanes = new System.Collections.Generic.List<UltraExplorerBarContainerControl>();
+            foreach (UltraExplorerBarGroup oldGroup in this.ultraExplorerBar1.Groups)
+                if (oldGroup.Container != null)
+                    oldPanes.Add(oldGroup.Container);
             this.ultraExplorerBar1.Groups.Clear();
+            foreach (UltraExplorerBarContainerControl oldPane in oldPanes)
+                oldPane.Dispose();
 
             XmlDocument navigationXmlDocument = null;
             try

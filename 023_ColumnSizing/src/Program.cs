@@ -15,12 +15,14 @@ namespace ColumnSizing
 		private static void Main()
 		{
 			// App Styling
-			Stream theme = ResourceManager.GetTheme("SampleBrowser.isl");
-
-			// The theme is optional; without that resource the app runs with default styling.
-			if (null != theme)
+			using (Stream theme = ResourceManager.GetTheme("SampleBrowser.isl"))
 			{
-				StyleManager.Load(theme);
+
+				// The theme is optional; without that resource the app runs with default styling.
+				if (null != theme)
+				{
+					StyleManager.Load(theme);
+				}
 			}
 
             Application.EnableVisualStyles();

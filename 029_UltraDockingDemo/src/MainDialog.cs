@@ -1552,8 +1552,8 @@ namespace UltraDockingDemo
 		}
 
 		/// <summary>
-		/// Loads a layout from XML. A missing file or unreadable content is ignored and leaves the
-		/// current layout unchanged. The combos and menu items are not rebuilt here; only
+		/// Loads a layout from XML. A missing file or unreadable content is reported in a message
+		/// box. The combos and menu items are not rebuilt here; only
 		/// PropertyChanged can bring them back in step.
 		/// </summary>
 		private void menuItemLoadLayout_Click(object sender, System.EventArgs e)
@@ -1571,8 +1571,9 @@ namespace UltraDockingDemo
 
 				this.ultraDockManager1.LoadFromXML(fileStream);
             }
-            catch
+            catch (Exception ex)
             {
+                MessageBox.Show(this, ex.Message, this.Text, MessageBoxButtons.OK, MessageBoxIcon.Error);
             }
 			finally
 			{

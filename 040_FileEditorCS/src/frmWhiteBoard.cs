@@ -308,7 +308,7 @@ namespace File_Editor_CS {
                 SaveDocument();
                 break;
             case "Copy":
-                Clipboard.SetDataObject(PictureBox1.Image);
+                Clipboard.SetDataObject(PictureBox1.Image, true);
                 break;
             case "Paste":
                 System.Drawing.Bitmap ClipImage = (System.Drawing.Bitmap)Clipboard.GetDataObject().GetData(typeof(Bitmap));
@@ -318,6 +318,8 @@ namespace File_Editor_CS {
                 SetImage(ClipImage);
                 break;
             case "Clear":
+                if (g != null)
+                    g.Dispose();
                 g = System.Drawing.Graphics.FromImage(ImageBuffer);
                 g.Clear(Color.White);
                 // Refresh repaints the whole board after clearing it to white.

@@ -30,10 +30,11 @@ Public Class SampleForm
     ''' </summary>
     Private Sub SampleForm_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         ' If no theme stream is returned, styling is skipped and the form keeps its default look.
-        Dim stylePath As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If (stylePath IsNot Nothing) Then
-            AppStyling.StyleManager.Load(stylePath)
-        End If
+        Using stylePath As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If (stylePath IsNot Nothing) Then
+                AppStyling.StyleManager.Load(stylePath)
+            End If
+        End Using
         Me.InitializeForm()
 
         ' The chart builders below read OlympicsData.Countries, so this must run before them.

@@ -33,10 +33,11 @@ Partial Public Class SampleForm
 
         ' The theme is optional. When the resource is not found, the form keeps its default
         ' styling.
-        Dim theme As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If theme IsNot Nothing Then
-            StyleManager.Load(theme)
-        End If
+        Using theme As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If theme IsNot Nothing Then
+                StyleManager.Load(theme)
+            End If
+        End Using
 
         ' InitializeForm must run before CreateChart, because the chart's axes take their starting
         ' values from the sliders.

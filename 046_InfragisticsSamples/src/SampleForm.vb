@@ -42,10 +42,11 @@ Public Class SampleForm
 	''' </summary>
 	Public Sub New()
 		' When the theme resource is not found, the form keeps its default look.
-		Dim themeStream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-		If themeStream IsNot Nothing Then
-			Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
-		End If
+		Using themeStream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+			If themeStream IsNot Nothing Then
+				Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
+			End If
+		End Using
 
 		' This call is required by the designer.
 		InitializeComponent()

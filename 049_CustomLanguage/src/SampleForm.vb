@@ -21,9 +21,10 @@ Public Class SampleForm
 
     Private Sub Form1Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
-        Dim stream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' The theme is applied only when the resource stream was found.
-        If (Not (stream) Is Nothing) Then Infragistics.Win.AppStyling.StyleManager.Load(stream)
+        Using stream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' The theme is applied only when the resource stream was found.
+            If (Not (stream) Is Nothing) Then Infragistics.Win.AppStyling.StyleManager.Load(stream)
+        End Using
 
         Dim ebnfResult As Infragistics.Documents.Parsing.EbnfLoadResult = Infragistics.Documents.Parsing.Grammar.LoadEbnf(GetEbnf("XML.ebnf"))
         ' When the grammar fails to load, no document is created and the Parse handler is never

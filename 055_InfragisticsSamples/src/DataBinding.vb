@@ -48,11 +48,12 @@ Public Class DataBinding
    Private Sub Form1Load(ByVal sender As Object, ByVal e As System.EventArgs)
 
       ' Initialize the stylemanager object
-      Dim isl As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+      Using isl As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
 
-      If Not isl Is Nothing Then
-         Infragistics.Win.AppStyling.StyleManager.Load(isl)
-      End If
+         If Not isl Is Nothing Then
+            Infragistics.Win.AppStyling.StyleManager.Load(isl)
+         End If
+      End Using
 
       Me.InitializeForm()
 

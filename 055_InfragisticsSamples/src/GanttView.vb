@@ -66,10 +66,11 @@ Public Class GanttView
 
         ' The theme is applied only when the resource stream is found; otherwise the default look
         ' stays.
-        Dim stream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If stream IsNot Nothing Then
-            Win.AppStyling.StyleManager.Load(stream)
-        End If
+        Using stream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If stream IsNot Nothing Then
+                Win.AppStyling.StyleManager.Load(stream)
+            End If
+        End Using
 
         InitializeForm()
 

@@ -44,10 +44,11 @@ Partial Public Class MdiForm
         ' The theme is loaded before InitializeComponent so that the style is in place when
         ' the form's components are created. A Nothing stream is skipped, and the form opens
         ' without the theme.
-        Dim defaultstream As Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If defaultstream IsNot Nothing Then
-            StyleManager.Load(defaultstream)
-        End If
+        Using defaultstream As Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If defaultstream IsNot Nothing Then
+                StyleManager.Load(defaultstream)
+            End If
+        End Using
         InitializeComponent()
     End Sub
 

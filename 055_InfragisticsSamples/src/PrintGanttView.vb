@@ -55,12 +55,13 @@ Partial Public Class PrintGanttView
 
 	Private Sub Form1Load(ByVal sender As Object, ByVal e As System.EventArgs)
 		' Load the theme file
-		Dim reader As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+		Using reader As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
 
-		' With no theme stream, loading is skipped and the form keeps its default look.
-		If reader IsNot Nothing Then
-			StyleManager.Load(reader)
-		End If
+			' With no theme stream, loading is skipped and the form keeps its default look.
+			If reader IsNot Nothing Then
+				StyleManager.Load(reader)
+			End If
+		End Using
 
 		' Set up the UI and Print Document
 		InitializeForm()

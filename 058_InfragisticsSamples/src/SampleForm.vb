@@ -7,8 +7,9 @@ Public Class SampleForm
 #Region "Form Setup"
 
     Public Sub New()
-        Dim styleStream As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If styleStream IsNot Nothing Then Win.AppStyling.StyleManager.Load(styleStream)
+        Using styleStream As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If styleStream IsNot Nothing Then Win.AppStyling.StyleManager.Load(styleStream)
+        End Using
         InitializeComponent()
         InitializeForm()
     End Sub

@@ -10,11 +10,12 @@ Public Partial Class SampleForm
     Sub New()
 
         ' load the application styling theme
-        Dim themeStream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' The theme is optional. Without it, the default styling is kept.
-        If themeStream IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
-        End If
+        Using themeStream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' The theme is optional. Without it, the default styling is kept.
+            If themeStream IsNot Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
+            End If
+        End Using
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()

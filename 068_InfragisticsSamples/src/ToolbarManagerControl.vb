@@ -14,11 +14,12 @@ Public Class ToolbarManagerControl
 
     Public Sub New()
         ' Bootstrap the skin from our embedded .isl
-        Dim stream As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' The style is loaded before InitializeComponent so the controls it creates pick up the
-        ' skin. When the theme stream is Nothing, the load is skipped and the default look is
-        ' kept.
-        If stream IsNot Nothing Then Infragistics.Win.AppStyling.StyleManager.Load(stream)
+        Using stream As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' The style is loaded before InitializeComponent so the controls it creates pick up the
+            ' skin. When the theme stream is Nothing, the load is skipped and the default look is
+            ' kept.
+            If stream IsNot Nothing Then Infragistics.Win.AppStyling.StyleManager.Load(stream)
+        End Using
 
         ' This call is required by the Windows Form Designer.
         Me.InitializeComponent()

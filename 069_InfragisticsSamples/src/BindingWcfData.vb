@@ -19,10 +19,11 @@ Partial Public Class BindingWcfData
     Private Sub Form1Load(sender As Object, e As EventArgs)
 
         ' Apply theme
-        Dim stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If stream IsNot Nothing Then
-            StyleManager.Load(stream)
-        End If
+        Using stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If stream IsNot Nothing Then
+                StyleManager.Load(stream)
+            End If
+        End Using
 
         ' Load world countries data
         Dim wdp As New WorldDataProvider()

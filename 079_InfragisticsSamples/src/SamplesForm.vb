@@ -7,8 +7,9 @@ Partial Public Class SamplesForm
 
     Private Sub SamplesForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim stream As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If stream IsNot Nothing Then StyleManager.Load(stream)
+        Using stream As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If stream IsNot Nothing Then StyleManager.Load(stream)
+        End Using
 
         InitializeForm()
 

@@ -31,11 +31,12 @@ Partial Public Class SampleForm
     Private Sub OnFormLoaded(ByVal sender As Object, ByVal e As System.EventArgs)
 
         'Apply a theme to the form and all controls 
-        Dim themeFilter = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' Without the theme file the form keeps its default look.
-        If themeFilter IsNot Nothing Then
-            Win.AppStyling.StyleManager.Load(themeFilter)
-        End If
+        Using themeFilter = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' Without the theme file the form keeps its default look.
+            If themeFilter IsNot Nothing Then
+                Win.AppStyling.StyleManager.Load(themeFilter)
+            End If
+        End Using
 
         ' Initialize Form with DockArea Panels
         Me.InitializeForm()

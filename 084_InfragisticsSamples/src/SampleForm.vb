@@ -30,12 +30,13 @@ Public Class SampleForm
 	#Region "Public Methods"
 
     Public Sub New()
-        Dim steam As Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' if there is a resource loaded for key
-        If steam IsNot Nothing Then
-            ' attempt to load the theme if one was previously stored on the storage reference
-            StyleManager.Load(steam)
-        End If
+        Using steam As Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' if there is a resource loaded for key
+            If steam IsNot Nothing Then
+                ' attempt to load the theme if one was previously stored on the storage reference
+                StyleManager.Load(steam)
+            End If
+        End Using
         InitializeComponent()
         InitializeForm()
     End Sub

@@ -5,10 +5,11 @@ Partial Public Class SamplesForm
 	Protected DataChart As UltraDataChart
 
 	Public Sub New()
-		Dim themeStream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-		If themeStream IsNot Nothing Then
-			Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
-		End If
+		Using themeStream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+			If themeStream IsNot Nothing Then
+				Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
+			End If
+		End Using
 
 		' Call InitializeComponent to create form
 		InitializeComponent()

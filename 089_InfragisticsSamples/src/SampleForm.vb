@@ -18,11 +18,12 @@ Public Class SampleForm
     ''' </remarks>
     Public Sub New()
         
-        Dim theme As Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' When no theme stream is returned, loading is skipped and the default appearance stays.
-        If theme IsNot Nothing Then
-            AppStyling.StyleManager.Load(theme)
-        End If
+        Using theme As Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' When no theme stream is returned, loading is skipped and the default appearance stays.
+            If theme IsNot Nothing Then
+                AppStyling.StyleManager.Load(theme)
+            End If
+        End Using
         ' InitializeForm must run after InitializeComponent, because it uses UltraFormManager1,
         ' the splitters and sampleInfo, which are created there.
         Me.InitializeComponent()

@@ -22,13 +22,14 @@ Partial Public Class SampleForm
 		Me.InitializeComponent()
 
         ' Load the stream of the theme file.
-        Dim stream As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+        Using stream As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
 
-        ' If the theme file is obtained, load the theme.
-        ' Otherwise, the application will use the current theme.
-        If stream IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(stream)
-        End If
+            ' If the theme file is obtained, load the theme.
+            ' Otherwise, the application will use the current theme.
+            If stream IsNot Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(stream)
+            End If
+        End Using
 
         ' Add any initialization after the InitializeComponent() call.
         AddHandler cmboAppStyleLibrary.ValueChanged, AddressOf cmboAppStyleLibrary_ValueChanged

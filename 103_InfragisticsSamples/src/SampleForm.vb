@@ -5,13 +5,13 @@ Public Class SampleForm
     Public Sub New()
 
         ' Follow Theme
-        Dim theme As System.IO.Stream
-        theme = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' The theme file may be absent; then nothing is loaded and the form keeps its default
-        ' look.
-        If Not theme Is Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(theme)
-        End If
+        Using theme As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' The theme file may be absent; then nothing is loaded and the form keeps its default
+            ' look.
+            If Not theme Is Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(theme)
+            End If
+        End Using
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()

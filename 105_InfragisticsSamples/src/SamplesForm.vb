@@ -25,9 +25,10 @@ Partial Public Class SamplesForm
 
     Private Sub SamplesForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Load the Theme
-        Dim themeStream As Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' With no theme resource, the default styling stays.
-        If themeStream IsNot Nothing Then StyleManager.Load(themeStream)
+        Using themeStream As Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' With no theme resource, the default styling stays.
+            If themeStream IsNot Nothing Then StyleManager.Load(themeStream)
+        End Using
 
         'Intialize the form
         Me.InitializeForm()

@@ -19,12 +19,13 @@ Public Class SampleForm
     End Sub
 
     Private Sub Form1Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        Dim stream As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+        Using stream As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
 
-        ' Without the theme file the form keeps its default styling.
-        If Not stream Is Nothing Then
-            StyleManager.Load(stream)
-        End If
+            ' Without the theme file the form keeps its default styling.
+            If Not stream Is Nothing Then
+                StyleManager.Load(stream)
+            End If
+        End Using
 
         InitializeForm()
     End Sub

@@ -12,12 +12,13 @@ Partial Public Class SampleForm
 	''' </summary>
 	Public Sub New()
 
-		Dim theme As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+		Using theme As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
 
-		' Styling is skipped when the theme resource is not found.
-		If theme IsNot Nothing Then
-			Infragistics.Win.AppStyling.StyleManager.Load(theme)
-		End If
+			' Styling is skipped when the theme resource is not found.
+			If theme IsNot Nothing Then
+				Infragistics.Win.AppStyling.StyleManager.Load(theme)
+			End If
+		End Using
 
 		'Should be first call to initialize this form. 
 		InitializeComponent()

@@ -27,8 +27,9 @@ Public Class SamplesForm
     Private Sub SamplesFormLoad(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
         ' Without the theme file, the default styling stays.
-        Dim stream As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If stream IsNot Nothing Then AppStyling.StyleManager.Load(stream)
+        Using stream As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If stream IsNot Nothing Then AppStyling.StyleManager.Load(stream)
+        End Using
 
         Me.InitializeForm()
 

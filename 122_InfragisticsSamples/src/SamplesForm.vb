@@ -18,9 +18,10 @@ Public Class SamplesForm
     End Sub
 
     Private Sub SamplesForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim resourceStream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' Without the theme resource, the form keeps its default styling.
-        If resourceStream IsNot Nothing Then Infragistics.Win.AppStyling.StyleManager.Load(resourceStream)
+        Using resourceStream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' Without the theme resource, the form keeps its default styling.
+            If resourceStream IsNot Nothing Then Infragistics.Win.AppStyling.StyleManager.Load(resourceStream)
+        End Using
         InitializeForm()
 
         data = New FinancialDataCollection()

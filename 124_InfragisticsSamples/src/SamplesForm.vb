@@ -10,11 +10,12 @@ Partial Public Class SamplesForm
 
     Private Sub SamplesForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        Dim themeStream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' If the theme resource is not found, the form keeps its default styling.
-        If themeStream IsNot Nothing Then
-            StyleManager.Load(themeStream)
-        End If
+        Using themeStream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' If the theme resource is not found, the form keeps its default styling.
+            If themeStream IsNot Nothing Then
+                StyleManager.Load(themeStream)
+            End If
+        End Using
 
         InitializeForm()
 

@@ -25,11 +25,12 @@ Partial Public Class SampleForm
     Private Sub Form1Load(sender As Object, e As EventArgs)
 
         'Set theme
-        Dim theme As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' A missing theme resource is skipped and the default styling is kept.
-        If theme IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(theme)
-        End If
+        Using theme As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' A missing theme resource is skipped and the default styling is kept.
+            If theme IsNot Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(theme)
+            End If
+        End Using
 
         'Initialize form
         InitializeForm()

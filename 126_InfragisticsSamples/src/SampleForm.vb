@@ -23,10 +23,11 @@ Public Class SampleForm
 	Private Sub SampleForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
 		' The theme is optional. If the resource is not found, the form keeps its default
 		' styling.
-		Dim themeStream As Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-		If themeStream IsNot Nothing Then
-			Win.AppStyling.StyleManager.Load(themeStream)
-		End If
+		Using themeStream As Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+			If themeStream IsNot Nothing Then
+				Win.AppStyling.StyleManager.Load(themeStream)
+			End If
+		End Using
 
 		' This must run before CreateChart, which reads the starting values from the sliders
 		' set here. It must also run before the handlers below are attached. Otherwise setting

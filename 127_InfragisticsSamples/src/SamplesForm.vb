@@ -14,11 +14,12 @@ Public Class SamplesForm
 	''' </summary>
 	Private Sub SamplesForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 		' Load the theme
-		Dim stream__1 As Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-		' If the theme resource is missing, loading is skipped and the default styling stays.
-		If stream__1 IsNot Nothing Then
-			Win.AppStyling.StyleManager.Load(stream__1)
-		End If
+		Using stream__1 As Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+			' If the theme resource is missing, loading is skipped and the default styling stays.
+			If stream__1 IsNot Nothing Then
+				Win.AppStyling.StyleManager.Load(stream__1)
+			End If
+		End Using
 
 		' Initialize Form
 		Me.InitializeForm()

@@ -2,11 +2,12 @@ Public Class SamplesForm
 
     Private Sub SamplesForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        Dim m_ThemeStream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' The theme is optional; without it the form keeps its default styling.
-        If m_ThemeStream IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(m_ThemeStream)
-        End If
+        Using m_ThemeStream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' The theme is optional; without it the form keeps its default styling.
+            If m_ThemeStream IsNot Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(m_ThemeStream)
+            End If
+        End Using
 
         Me.InitializeForm()
 

@@ -57,11 +57,12 @@ Partial Public Class NotesDataBinding
 
     Private Sub Form1Load(ByVal sender As Object, ByVal e As EventArgs)
         ' Initialize some form properties such as the sample description and title.
-        Dim themeStream As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' The theme is optional; without the resource the form keeps its default look.
-        If Not themeStream Is Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
-        End If
+        Using themeStream As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' The theme is optional; without the resource the form keeps its default look.
+            If Not themeStream Is Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
+            End If
+        End Using
 
         Me.InitializeForm()
         Me.InitializeOwners()

@@ -9,11 +9,12 @@ Public Class SampleForm
     Public Sub New()
 
         'load the style definitions
-        Dim themeStream As Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing) 'SampleBrowser.isl
-        If Not themeStream Is Nothing Then
-            'Load theme from stream
-            Win.AppStyling.StyleManager.Load(themeStream)
-        End If
+        Using themeStream As Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing) 'SampleBrowser.isl
+            If Not themeStream Is Nothing Then
+                'Load theme from stream
+                Win.AppStyling.StyleManager.Load(themeStream)
+            End If
+        End Using
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()

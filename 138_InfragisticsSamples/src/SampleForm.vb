@@ -40,11 +40,12 @@ Public Class SampleForm
     Public Sub New()
 
         ' Load the .isl theme for the project
-        Dim themeStream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' A missing theme resource is skipped and the form keeps its default styling.
-        If themeStream IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
-        End If
+        Using themeStream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' A missing theme resource is skipped and the form keeps its default styling.
+            If themeStream IsNot Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
+            End If
+        End Using
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()

@@ -31,11 +31,12 @@ Public Class SampleForm
 
     Private Sub SampleForm_Load(ByVal sender As Object, ByVal e As EventArgs)
         ' Apply theme
-        Dim theme As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' Without the theme resource the default styling is kept.
-        If theme IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(theme)
-        End If
+        Using theme As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' Without the theme resource the default styling is kept.
+            If theme IsNot Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(theme)
+            End If
+        End Using
 
         ' Initialize form
         Me.InitializeForm()

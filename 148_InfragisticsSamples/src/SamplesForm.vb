@@ -21,9 +21,10 @@ Partial Public Class SamplesForm
 	Private Sub SamplesForm_Load(sender As Object, e As EventArgs)
 		' Load the theme for sample browser.
 		' NOTE: The application will function even if the call below does not load the theme.
-		Dim theme = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-		' Without the theme, the form keeps its default styling.
-		If theme IsNot Nothing Then StyleManager.Load(theme)
+		Using theme = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+			' Without the theme, the form keeps its default styling.
+			If theme IsNot Nothing Then StyleManager.Load(theme)
+		End Using
 
 		' InitializeData must run first: assigning DataSource raises InitializeLayout, which
 		' looks up columns by key, so the columns have to exist by then.

@@ -30,10 +30,11 @@ Public Class SamplesForm
     Public Sub New()
 
         ' Load style settings for this sample
-        Dim theme As IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If theme IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(theme)
-        End If
+        Using theme As IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If theme IsNot Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(theme)
+            End If
+        End Using
 
         ' This call is required by the designer.
         InitializeComponent()

@@ -40,10 +40,11 @@ Public Class SampleForm
     Public Sub New()
         ' The theme is loaded before InitializeComponent so the controls are created with the
         ' style already in place; without the theme resource the form keeps its default look.
-        Dim theme As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If (theme IsNot Nothing) Then
-            Infragistics.Win.AppStyling.StyleManager.Load(theme)
-        End If
+        Using theme As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If (theme IsNot Nothing) Then
+                Infragistics.Win.AppStyling.StyleManager.Load(theme)
+            End If
+        End Using
         Me.InitializeComponent()
         Me.InitializeForm()
     End Sub

@@ -8,10 +8,11 @@ Public Class SampleForm
     Sub New()
         ' Loaded before InitializeComponent; if the resource is not found, the form keeps its
         ' default look.
-        Dim theme As System.IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If Not theme Is Nothing Then
-            Win.AppStyling.StyleManager.Load(theme)
-        End If
+        Using theme As System.IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If Not theme Is Nothing Then
+                Win.AppStyling.StyleManager.Load(theme)
+            End If
+        End Using
 
         InitializeComponent()
         ' Must follow InitializeComponent, since it sets properties on controls created there.

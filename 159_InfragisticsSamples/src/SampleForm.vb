@@ -5,11 +5,12 @@ Public Class SampleForm
     Public Sub New()
 
         ' This applies the theme before initializing the sample
-        Dim stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' With no theme resource the stream is Nothing, and the form keeps its default styling.
-        If stream IsNot Nothing Then
-            Win.AppStyling.StyleManager.Load(stream)
-        End If
+        Using stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' With no theme resource the stream is Nothing, and the form keeps its default styling.
+            If stream IsNot Nothing Then
+                Win.AppStyling.StyleManager.Load(stream)
+            End If
+        End Using
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()

@@ -15,10 +15,11 @@ Partial Public Class SampleForm
 		AddHandler Me.Load, AddressOf Me.Form1Load
 	End Sub
 	Private Sub Form1Load(ByVal sender As Object, ByVal e As System.EventArgs)
-		Dim stm As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-		If stm IsNot Nothing Then
-			Infragistics.Win.AppStyling.StyleManager.Load(stm)
-		End If
+		Using stm As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+			If stm IsNot Nothing Then
+				Infragistics.Win.AppStyling.StyleManager.Load(stm)
+			End If
+		End Using
 
 		' Handlers are attached only after InitializeForm, so the starting values set there (path
 		' index 2, margins of 35, scaling and opacity index 4) do not run them. The carousel keeps

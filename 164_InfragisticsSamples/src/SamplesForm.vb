@@ -19,12 +19,13 @@ Partial Public Class SamplesForm
 
     Private Sub SamplesForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         ' Load the Style isl using the ResourceManager.
-        Dim isl As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+        Using isl As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
 
-        ' A missing theme stream leaves the default look instead of failing the load.
-        If isl IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(isl)
-        End If
+            ' A missing theme stream leaves the default look instead of failing the load.
+            If isl IsNot Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(isl)
+            End If
+        End Using
 
         Me.InitializeForm()
 

@@ -13,11 +13,12 @@ Public Partial Class SamplesForm
 
    Private Sub SamplesForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-      Dim theme As System.IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-      ' With no theme, the form keeps its default styling.
-      If theme IsNot Nothing Then
-         Infragistics.Win.AppStyling.StyleManager.Load(theme)
-      End If
+      Using theme As System.IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+         ' With no theme, the form keeps its default styling.
+         If theme IsNot Nothing Then
+            Infragistics.Win.AppStyling.StyleManager.Load(theme)
+         End If
+      End Using
       Me.InitializeForm()
       Me.InitializeData()
    End Sub

@@ -23,10 +23,11 @@ Public Class SamplesForm
 
     Private Sub SampleForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' If the theme resource is not found, the default styling is kept.
-        Dim s = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If s IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(s)
-        End If
+        Using s = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If s IsNot Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(s)
+            End If
+        End Using
 
         ' Must exist before InitializeForm, because selecting the first combo item there
         ' builds a chart bound to this data.

@@ -11,11 +11,12 @@ Public Partial Class SampleForm
 			' The style library is loaded before InitializeComponent so the controls are
 			' created with it already in effect. When no theme resource is found, the form
 			' keeps its default look.
-			Dim embeddedStream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+			Using embeddedStream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
 
-			If (Not embeddedStream Is Nothing) Then
-					Infragistics.Win.AppStyling.StyleManager.Load(embeddedStream)
-			End If
+				If (Not embeddedStream Is Nothing) Then
+						Infragistics.Win.AppStyling.StyleManager.Load(embeddedStream)
+				End If
+			End Using
 
 		End If
 

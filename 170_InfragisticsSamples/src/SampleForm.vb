@@ -30,9 +30,10 @@ Public Class SampleForm
     End Sub
     Public Sub New()
 
-        Dim ms As System.IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' Without the theme file, the default styling stays.
-        If ms IsNot Nothing Then Win.AppStyling.StyleManager.Load(ms)
+        Using ms As System.IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' Without the theme file, the default styling stays.
+            If ms IsNot Nothing Then Win.AppStyling.StyleManager.Load(ms)
+        End Using
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()

@@ -45,10 +45,11 @@ Public Class SampleForm
 
 	Private Sub SampleForm_Load(ByVal sender As Object, ByVal e As EventArgs)
 		' When no theme stream is returned, the form keeps its default styling.
-		Dim stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-		If stream IsNot Nothing Then
-			Win.AppStyling.StyleManager.Load(stream)
-		End If
+		Using stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+			If stream IsNot Nothing Then
+				Win.AppStyling.StyleManager.Load(stream)
+			End If
+		End Using
 		' This runs after the theme is loaded, so the caption and sample info are set on the
 		' styled form.
 		Me.InitializeForm()

@@ -28,11 +28,12 @@ Partial Public Class SampleForm
     End Sub
 
     Private Sub OnFormLoaded(sender As Object, e As EventArgs)
-        Dim resourceStream As IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+        Using resourceStream As IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
 
-        If (resourceStream IsNot Nothing) Then
-            Infragistics.Win.AppStyling.StyleManager.Load(resourceStream)
-        End If
+            If (resourceStream IsNot Nothing) Then
+                Infragistics.Win.AppStyling.StyleManager.Load(resourceStream)
+            End If
+        End Using
 
         ' Load in the country and olympics data.
         Countries = New List(Of String) From {My.Resources.lblCountryUS,

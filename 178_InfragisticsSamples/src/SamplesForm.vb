@@ -26,11 +26,12 @@ Partial Public Class SamplesForm
     Private Sub SamplesForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Set the StyleManager
 
-        Dim stream As System.IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' If the theme resource is missing, the form keeps its default styling instead of failing.
-        If stream IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(stream)
-        End If
+        Using stream As System.IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' If the theme resource is missing, the form keeps its default styling instead of failing.
+            If stream IsNot Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(stream)
+            End If
+        End Using
 
         ' Initialize
         InitializeForm()

@@ -7,9 +7,10 @@ Public Class SampleForm
     Public Sub New()
         ' The theme loads before InitializeComponent so the controls are created under it.
         ' With no stream, the default look stays.
-        Dim s As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+        Using s As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
 
-        If s IsNot Nothing Then Win.AppStyling.StyleManager.Load(s)
+            If s IsNot Nothing Then Win.AppStyling.StyleManager.Load(s)
+        End Using
 
         InitializeComponent()
         InitializeForm()

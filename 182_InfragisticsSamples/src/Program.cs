@@ -20,6 +20,7 @@ namespace Infragistics.Samples
             // SampleForm is created.
             if (theme != null)
                 StyleManager.Load(theme);
+            theme?.Dispose();
             Application.EnableVisualStyles();
             // This must run before any window is created, or WinForms throws
             // InvalidOperationException.

@@ -92,6 +92,7 @@ Partial Public Class SampleForm
         ' If the theme resource is missing, no style is loaded and the form uses default styles.
         If stylesheet IsNot Nothing Then
             StyleManager.Load(stylesheet)
+            stylesheet.Dispose()
         End If
 
         ' This call is required by the designer.

@@ -22,6 +22,7 @@ Public Class SampleForm
         ' If the theme resource is missing, the form keeps its default styling.
         If ms IsNot Nothing Then
             Infragistics.Win.AppStyling.StyleManager.Load(ms)
+            ms.Dispose()
         End If
 
         ' This call is required by the Windows Form Designer.

@@ -3,10 +3,11 @@ Public Class SamplesForm
 	Public Sub New()
 		' The theme is loaded before InitializeComponent. When the resource is not found, loading
 		' is skipped and the default look stays.
-		Dim s = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-		If s IsNot Nothing Then
-			Infragistics.Win.AppStyling.StyleManager.Load(s)
-		End If
+		Using s = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+			If s IsNot Nothing Then
+				Infragistics.Win.AppStyling.StyleManager.Load(s)
+			End If
+		End Using
 		InitializeComponent()
 		AddHandler Load, AddressOf SamplesForm_Load
 		AddHandler ultraLiveTileView1.ApplicationBarInitializing, AddressOf UltraLiveTileView1_ApplicationBarInitializing

@@ -30,11 +30,12 @@ Partial Public Class SamplesForm
     ''' </summary>
     Public Sub New()
         ' Apply the current theme.
-        Dim styleStream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' The theme is optional. If the resource is missing, the form keeps its default styling.
-        If styleStream IsNot Nothing Then
-            Win.AppStyling.StyleManager.Load(styleStream)
-        End If
+        Using styleStream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' The theme is optional. If the resource is missing, the form keeps its default styling.
+            If styleStream IsNot Nothing Then
+                Win.AppStyling.StyleManager.Load(styleStream)
+            End If
+        End Using
         InitializeComponent()
         ' The chart is built on Load rather than here, so handlers that fire earlier must cope
         ' with DataChart being Nothing.

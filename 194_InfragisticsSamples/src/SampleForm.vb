@@ -37,6 +37,7 @@ Public Partial Class SampleForm
         ' With no theme stream, the form keeps its default styling.
         If Not theme Is Nothing Then
             Infragistics.Win.AppStyling.StyleManager.Load(theme)
+            theme.Dispose()
         End If
 
         Me.InitializeForm()

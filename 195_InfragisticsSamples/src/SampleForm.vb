@@ -19,13 +19,14 @@ Partial Public Class SampleForm
 	End Sub
 
 	Private Sub Form1Load(ByVal sender As Object, ByVal e As EventArgs)
-		Dim theme As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+		Using theme As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
 
-		' Without the theme resource the default styling stays. It is loaded before any chart or
-		' form setting is created.
-		If theme IsNot Nothing Then
-			Win.AppStyling.StyleManager.Load(theme)
-		End If
+			' Without the theme resource the default styling stays. It is loaded before any chart or
+			' form setting is created.
+			If theme IsNot Nothing Then
+				Win.AppStyling.StyleManager.Load(theme)
+			End If
+		End Using
 
 		Me.InitializeForm()
 

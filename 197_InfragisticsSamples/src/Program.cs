@@ -20,6 +20,7 @@ namespace Infragistics.Samples
             if (theme != null)
             {
                 StyleManager.Load(theme);
+                theme.Dispose();
             }
 
             Application.EnableVisualStyles();

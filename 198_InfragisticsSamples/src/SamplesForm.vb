@@ -11,12 +11,13 @@ Public Class SamplesForm
     End Sub
 
     Private Sub SamplesForm_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Dim stream As System.IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+        Using stream As System.IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
 
-        ' If the theme resource is not found, the form keeps its default styling.
-        If stream IsNot Nothing Then
-            Win.AppStyling.StyleManager.Load(stream)
-        End If
+            ' If the theme resource is not found, the form keeps its default styling.
+            If stream IsNot Nothing Then
+                Win.AppStyling.StyleManager.Load(stream)
+            End If
+        End Using
 
         InitializeForm()
 

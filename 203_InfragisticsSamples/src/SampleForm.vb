@@ -20,10 +20,11 @@ Public Class SampleForm
 
     Private Sub SampleForm_Load(ByVal sender As Object, ByVal e As EventArgs)
         ' The theme is optional. When no stream is returned, the default styling stays.
-        Dim s As IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If s IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(s)
-        End If
+        Using s As IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If s IsNot Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(s)
+            End If
+        End Using
 
         Me.InitializeForm()
 

@@ -17,6 +17,7 @@ Public Class SampleForm
         ' Without the theme resource the form keeps default styling.
         If themeStream IsNot Nothing Then
             Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
+            themeStream.Dispose()
         End If
 
         ' This call is required by the Windows Form Designer.

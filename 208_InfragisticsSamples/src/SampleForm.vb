@@ -11,10 +11,11 @@ Public Class SampleForm
 
         ' Apply the shared theme before the controls are built. If the theme resource is not
         ' found, the form keeps its default look.
-        Dim sThemeFile As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If sThemeFile IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(sThemeFile)
-        End If
+        Using sThemeFile As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If sThemeFile IsNot Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(sThemeFile)
+            End If
+        End Using
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()

@@ -14,11 +14,12 @@ Public Class RightToLeftDemo
     Private Sub Form1Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' If the theme resource is not found, the default styling stays in place.
-        Dim theme As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+        Using theme As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
 
-        If theme IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(theme)
-        End If
+            If theme IsNot Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(theme)
+            End If
+        End Using
 
         Me.InitializeForm()
         ' These coordinates are used inside whichever box hoverPanel joins: 5 pixels from the

@@ -13,11 +13,12 @@ Public Partial Class SampleForm
     End Sub
 
     Private Sub Form1Load(ByVal sender As Object, ByVal e As EventArgs)
-        Dim theme As IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' The theme is optional; when it is not found the form keeps its default styling.
-        If theme IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(theme)
-        End If
+        Using theme As IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' The theme is optional; when it is not found the form keeps its default styling.
+            If theme IsNot Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(theme)
+            End If
+        End Using
 
         InitializeForm()
 

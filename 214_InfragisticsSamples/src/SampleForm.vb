@@ -20,10 +20,11 @@ Public Partial Class SampleForm
 
     Private Sub Form1Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         'load the stylemanagerlib for theme switching functionality
-        Dim iStm As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If Not iStm Is Nothing Then
-            StyleManager.Load(iStm)
-        End If
+        Using iStm As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If Not iStm Is Nothing Then
+                StyleManager.Load(iStm)
+            End If
+        End Using
 
         Me.InitializeForm()
 

@@ -24,10 +24,11 @@ Public Class SampleForm
     Private Sub SampleForm_Load(sender As Object, e As EventArgs)
 
         ' Load the theme for this sample.
-        Dim stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If (stream IsNot Nothing) Then
-            StyleManager.Load(stream)
-        End If
+        Using stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If (stream IsNot Nothing) Then
+                StyleManager.Load(stream)
+            End If
+        End Using
 
         ' The controls are filled and given their starting values before any handler is attached
         ' further down, so those assignments do not reach the chart, which is still Nothing at

@@ -12,12 +12,13 @@ Public Class SamplesForm
     Private Sub SamplesForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         ' load the current theme from the resource file
-        Dim fileStream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' If the theme file is absent, the form keeps its default styling.
-        If fileStream IsNot Nothing Then
-            ' load the resource theme
-            Win.AppStyling.StyleManager.Load(fileStream)
-        End If
+        Using fileStream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' If the theme file is absent, the form keeps its default styling.
+            If fileStream IsNot Nothing Then
+                ' load the resource theme
+                Win.AppStyling.StyleManager.Load(fileStream)
+            End If
+        End Using
 
         ' initialize form
         InitializeForm()

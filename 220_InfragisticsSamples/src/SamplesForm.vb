@@ -23,6 +23,7 @@ Public Class SamplesForm
 		' Without the theme stream, the form keeps the default look.
 		If theStream IsNot Nothing Then
 			StyleManager.Load(theStream)
+			theStream.Dispose()
 		End If
 
         ' Controls must exist before the localization and population steps below.

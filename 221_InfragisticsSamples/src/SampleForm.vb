@@ -15,11 +15,12 @@ Public Class SampleForm
 
     Public Sub New()
 
-        Dim studentCodeStyle As IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' When the theme resource is missing, the default look is kept.
-        If studentCodeStyle IsNot Nothing Then
-            StyleManager.Load(studentCodeStyle)
-        End If
+        Using studentCodeStyle As IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' When the theme resource is missing, the default look is kept.
+            If studentCodeStyle IsNot Nothing Then
+                StyleManager.Load(studentCodeStyle)
+            End If
+        End Using
 
 
         ' This call is required by the Windows Form Designer.

@@ -13,6 +13,7 @@ Partial Public Class SamplesForm
         Dim istream As IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
         If istream IsNot Nothing Then
             AppStyling.StyleManager.Load(istream)
+            istream.Dispose()
         End If
 
         Me.InitializeForm()

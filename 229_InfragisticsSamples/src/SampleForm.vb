@@ -12,6 +12,7 @@ Partial Public Class SampleForm
         If (themeStream IsNot Nothing) Then
 
             Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
+            themeStream.Dispose()
 
         End If
 

@@ -40,10 +40,11 @@ Public Class SampleForm
 		' Load Theme
         Dim themeName As String = "SampleBrowser.isl"
         ' When no stream comes back, the theme load is skipped and the default look stays.
-        Dim isl As IO.Stream = ResourceManager.GetTheme(themeName, Nothing)
-        If (Not isl Is Nothing) Then
-            StyleManager.Load(isl)
-        End If
+        Using isl As IO.Stream = ResourceManager.GetTheme(themeName, Nothing)
+            If (Not isl Is Nothing) Then
+                StyleManager.Load(isl)
+            End If
+        End Using
 
 		InitializeComponent()
 

@@ -56,12 +56,13 @@ Public Class SampleForm
     Public Sub New()
         ' Loaded before InitializeComponent so the style is in place when the controls are built;
         ' a missing theme leaves default styling.
-        Dim theme As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl")
+        Using theme As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl")
 
-        ' Check if the stream has any data
-        If Not (theme Is Nothing) Then
-            Infragistics.Win.AppStyling.StyleManager.Load(theme)
-        End If
+            ' Check if the stream has any data
+            If Not (theme Is Nothing) Then
+                Infragistics.Win.AppStyling.StyleManager.Load(theme)
+            End If
+        End Using
 
         ' This call is required by the designer.
         InitializeComponent()

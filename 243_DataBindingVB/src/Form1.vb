@@ -200,8 +200,8 @@ Partial Public Class Form1
 			row("StartDateTime") = startDT
 			row("EndDateTime") = endDT
 
-			' The upper bound is exclusive, so the index runs from 0 to Owners.Length - 2.
-			Dim ownerIndex As Integer = rnd.Next(0, Owners.Length - 1)
+			' The upper bound is exclusive, so the index runs from 0 to Owners.Length - 1.
+			Dim ownerIndex As Integer = rnd.Next(0, Owners.Length)
 			row("OwnerKey") = Owners(ownerIndex)
 
 			appointmentTable.Rows.Add(row)

@@ -25,6 +25,7 @@ namespace Infragistics.Samples
             if (theme != null)
             {
                 StyleManager.Load(theme);
+                theme.Dispose();
             }
 
             this.InitializeComponent();

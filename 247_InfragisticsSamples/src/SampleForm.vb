@@ -7,12 +7,13 @@ Public Class SampleForm
     Public Sub New()
         MyBase.New()
 
-        Dim theme As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+        Using theme As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
 
-        ' Without the theme resource the form keeps its default styling.
-        If (theme IsNot Nothing) Then
-            Win.AppStyling.StyleManager.Load(theme)
-        End If
+            ' Without the theme resource the form keeps its default styling.
+            If (theme IsNot Nothing) Then
+                Win.AppStyling.StyleManager.Load(theme)
+            End If
+        End Using
 
         InitializeComponent()
         Me.InitializeForm()

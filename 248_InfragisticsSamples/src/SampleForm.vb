@@ -99,11 +99,12 @@ Partial Public Class SampleForm
 
     Public Sub New()
         'Set Theme
-        Dim _theme As IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' The theme is optional; when the resource is not found the form keeps its default look.
-        If _theme IsNot Nothing Then
-            StyleManager.Load(_theme)
-        End If
+        Using _theme As IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' The theme is optional; when the resource is not found the form keeps its default look.
+            If _theme IsNot Nothing Then
+                StyleManager.Load(_theme)
+            End If
+        End Using
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()

@@ -43,12 +43,13 @@ Partial Public Class SampleForm
     Public Sub New()
 
         ' Load the theme or style for the application.
-        Dim theme As System.IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' A missing theme resource returns Nothing; the form then keeps the default look instead
-        ' of failing.
-        If theme IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(theme)
-        End If
+        Using theme As System.IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' A missing theme resource returns Nothing; the form then keeps the default look instead
+            ' of failing.
+            If theme IsNot Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(theme)
+            End If
+        End Using
 
         ' This call is required by the Windows Form Designer.
         Me.InitializeComponent()

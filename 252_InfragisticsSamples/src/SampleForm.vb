@@ -3,10 +3,11 @@ Public Class SampleForm
     Public Sub New()
         ' The theme is loaded before InitializeComponent so controls start out styled; with no
         ' stream the default look stays.
-        Dim themeStream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If themeStream IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
-        End If
+        Using themeStream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If themeStream IsNot Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
+            End If
+        End Using
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()

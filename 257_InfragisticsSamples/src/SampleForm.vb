@@ -7,10 +7,11 @@ Partial Public Class SampleForm
 		' The theme is loaded before InitializeComponent, so the style library is already in place
 		' when the controls are created. If the resource is missing, the stream is Nothing and the
 		' form keeps its default look.
-		Dim stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-		If stream IsNot Nothing Then
-			AppStyling.StyleManager.Load(stream)
-		End If
+		Using stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+			If stream IsNot Nothing Then
+				AppStyling.StyleManager.Load(stream)
+			End If
+		End Using
 		InitializeComponent()
         
 		' Add any initialization after the InitializeComponent() call.

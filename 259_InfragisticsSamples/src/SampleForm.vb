@@ -17,11 +17,12 @@ Partial Public Class SampleForm
 	End Sub
 
 	Private Sub SampleForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		Dim themeStream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-		' Without the theme resource the form keeps its default styling.
-		If themeStream IsNot Nothing Then
-			Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
-		End If
+		Using themeStream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+			' Without the theme resource the form keeps its default styling.
+			If themeStream IsNot Nothing Then
+				Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
+			End If
+		End Using
 
 		' Initializes Form
 		InitializeForm()

@@ -11,10 +11,10 @@ Imports Infragistics.Extension
 Public Class SamplesForm
 
     Private Sub Form1Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim stream As System.IO.Stream
-        stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' If the theme resource is not found, the default styling stays in place.
-        If stream IsNot Nothing Then StyleManager.Load(stream)
+        Using stream As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' If the theme resource is not found, the default styling stays in place.
+            If stream IsNot Nothing Then StyleManager.Load(stream)
+        End Using
         InitializeForm()
         DataChart = CreateChart()
         PanelCenter.ClientArea.Controls.Add(DataChart)

@@ -14,8 +14,9 @@ Public Class SampleForm
 
         ' The theme is loaded before InitializeComponent so the controls are created under it;
         ' without the resource the default look stays.
-        Dim theme As IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-		If theme IsNot Nothing Then Infragistics.Win.AppStyling.StyleManager.Load(theme)
+        Using theme As IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+			If theme IsNot Nothing Then Infragistics.Win.AppStyling.StyleManager.Load(theme)
+		End Using
 
 		'Required for Windows Form Designer support
 		InitializeComponent()

@@ -30,10 +30,11 @@ Partial Public Class SampleForm
 
     Private Sub Form1Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         ' If the theme resource is absent, the form keeps its default styling.
-        Dim themeStream As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If themeStream IsNot Nothing Then
-            StyleManager.Load(themeStream)
-        End If
+        Using themeStream As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If themeStream IsNot Nothing Then
+                StyleManager.Load(themeStream)
+            End If
+        End Using
 
         ' The handler is attached before InitializeForm so that setting SelectedIndex there
         ' raises ValueChanged and loads the initial theme.

@@ -28,9 +28,10 @@ Partial Public Class SampleForm
 
     Private Sub SampleForm_Load(ByVal sender As Object, ByVal e As EventArgs)
         ' Load the theme file
-        Dim theme As Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' When the theme resource is not found, the default styling stays in effect.
-        If theme IsNot Nothing Then Infragistics.Win.AppStyling.StyleManager.Load(theme)
+        Using theme As Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' When the theme resource is not found, the default styling stays in effect.
+            If theme IsNot Nothing Then Infragistics.Win.AppStyling.StyleManager.Load(theme)
+        End Using
 
         ' Initialize Form Manager
         InitializeForm()

@@ -25,11 +25,12 @@ Partial Public Class SampleForm
 
     Private Sub SampleForm_Load(sender As Object, e As EventArgs)
         ' load theme resource
-        Dim themeStream As Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' With no theme stream the form keeps its default styling.
-        If themeStream IsNot Nothing Then
-            StyleManager.Load(themeStream)
-        End If
+        Using themeStream As Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' With no theme stream the form keeps its default styling.
+            If themeStream IsNot Nothing Then
+                StyleManager.Load(themeStream)
+            End If
+        End Using
 
         InitializeForm()
         ' create legend

@@ -28,10 +28,11 @@ Public Partial Class SpinButtonAcceleration
 
     Private Sub Form1Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' With no theme found, the form keeps its default look.
-        Dim theme = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        If Not theme Is Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(theme)
-        End If
+        Using theme = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            If Not theme Is Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(theme)
+            End If
+        End Using
 
         _vItem = New ValueListItem()
         ' Must exist before InitializeForm runs, because SpinButtonForComboEditor fills it.

@@ -19,12 +19,13 @@ Public Class SamplesForm
 
     Private Sub SamplesForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' When no theme stream is returned, the step is skipped and the default styling stays.
-        Dim stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+        Using stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
 
-        'Loads the theme for the sample
-        If Not stream Is Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(stream)
-        End If
+            'Loads the theme for the sample
+            If Not stream Is Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(stream)
+            End If
+        End Using
 
         'Populate the data structures
         InitializeData()

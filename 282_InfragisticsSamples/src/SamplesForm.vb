@@ -20,11 +20,12 @@ Public Partial Class SamplesForm
     End Sub
 
     Private Sub SamplesForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        Dim styleLibraryStream As System.IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' The theme is optional. Without the resource, the default styling stays.
-        If styleLibraryStream IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(styleLibraryStream)
-        End If
+        Using styleLibraryStream As System.IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' The theme is optional. Without the resource, the default styling stays.
+            If styleLibraryStream IsNot Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(styleLibraryStream)
+            End If
+        End Using
 
         Me.InitializeForm()
 

@@ -18,11 +18,12 @@ Public Class SampleForm
 
     '' Form load event to initialize the form.
     Private Sub Form1Load(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim themeStream As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' The theme is optional. When it is absent, the default look stays.
-        If themeStream IsNot Nothing Then
-            Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
-        End If
+        Using themeStream As System.IO.Stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' The theme is optional. When it is absent, the default look stays.
+            If themeStream IsNot Nothing Then
+                Infragistics.Win.AppStyling.StyleManager.Load(themeStream)
+            End If
+        End Using
         InitializeForm()
     End Sub
 

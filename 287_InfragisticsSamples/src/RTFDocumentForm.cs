@@ -201,9 +201,9 @@ namespace Infragistics.Samples
                         // StartIndex 0 and EndIndex 2, the result is "" + "the" + " cat". The
                         // indices come from the last mouse-down, so they assume the text has not
                         // changed since then.
-                        this.richTextBox1.Text = rtfText.Substring(0, this.lastClickedSpellingError.StartIndex) +
-                                                 replacementWord + 
-                                                 rtfText.Substring(this.lastClickedSpellingError.EndIndex + 1);
+                        this.richTextBox1.Select(this.lastClickedSpellingError.StartIndex,
+                            this.lastClickedSpellingError.EndIndex + 1 - this.lastClickedSpellingError.StartIndex);
+                        this.richTextBox1.SelectedText = replacementWord;
                     }
                     break;
             }
@@ -254,11 +254,14 @@ namespace Infragistics.Samples
 				case "Font":
 				{
 					Infragistics.Win.UltraWinToolbars.FontListTool ft = (Infragistics.Win.UltraWinToolbars.FontListTool)e.Tool;
-					// A null SelectionFont (mixed fonts) or a bad font name throws here, and the
-					// catch leaves the selection unchanged.
+					// A mixed-font selection (null SelectionFont) takes its font from the tools; a bad
+					// font name throws here, and the catch leaves the selection unchanged.
 					try
 					{
-						richTextBox1.SelectionFont = new System.Drawing.Font(ft.Text, richTextBox1.SelectionFont.Size, richTextBox1.SelectionFont.Style); 
+						if (richTextBox1.SelectionFont == null)
+							richTextBox1.SelectionFont = this.GetCurrentFontInfo();
+						else
+							richTextBox1.SelectionFont = new System.Drawing.Font(ft.Text, richTextBox1.SelectionFont.Size, richTextBox1.SelectionFont.Style); 
 					}
 					catch 
 					{

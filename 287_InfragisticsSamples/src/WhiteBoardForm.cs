@@ -86,7 +86,7 @@ namespace Infragistics.Samples
                     break;
 
                 case "Copy":
-                    System.Windows.Forms.Clipboard.SetDataObject( pictureBox1.Image );
+                    System.Windows.Forms.Clipboard.SetDataObject( pictureBox1.Image, true );
                     break;
 
                 case "Paste":

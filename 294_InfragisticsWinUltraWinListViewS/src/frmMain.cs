@@ -1075,13 +1075,16 @@ namespace Infragistics.Win.UltraWinListView.Samples
 				// Populate ListView and NavigationBar accordingly
 				this.PopulateChildFolders(node);
 
+				if (!selectNode)
+				{
+					return;
+				}
+
 				this.PopulateListView(node);
 
 				// When the tree started the navigation, the node is already selected. It is
-				// selected again only for other sources, or when the caller asks not to re-select,
-				// as InitializeLocations does.
-				if (source != NavigateSource.Tree ||
-					selectNode == false)
+				// selected again only for other sources.
+				if (source != NavigateSource.Tree)
 				{
 					// Select the NavigationNode and scroll it into view
 					node.BringIntoView();
@@ -1553,9 +1556,8 @@ namespace Infragistics.Win.UltraWinListView.Samples
         private void unbFolders_InitializeLocations(object sender, Infragistics.Win.Misc.UltraWinNavigationBar.InitializeLocationsEventArgs e)
         {
             UltraTreeNode node = e.ParentLocation.Tag as UltraTreeNode;
-            // This event fills the children of a location, which needs the folders populated and
-            // the list updated. Passing false to Navigate makes it select the node even though the
-            // source is the navigation bar.
+            // This event fills the children of a location, which needs the folders populated; false
+            // keeps the list and the selected node as they are.
             Navigate(node, NavigateSource.NavigationBar, false);
         }
 

@@ -21,7 +21,7 @@ Public Class FileSystemSupport
     Private Shared Function DestroyIcon(ByVal hIcon As IntPtr) As Boolean
     End Function
 
-    ' The shell's structure with its fixed-size strings (SHFILEINFO in SHFileInfo.vb holds them as pointers).
+    ' The shell's structure with its fixed-size strings.
     <StructLayout(LayoutKind.Sequential, CharSet:=CharSet.Auto)>
     Private Structure SHFILEINFO_NATIVE
         Public hIcon As IntPtr

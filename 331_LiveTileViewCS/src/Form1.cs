@@ -259,8 +259,8 @@ namespace LiveTileViewCS
                     tile.DefaultView.Image.Scale80Percent.Image = new Bitmap(ImagePath + "photos-60x60.png");
 
                     tile.SmallImage.Scale100Percent.Image = new Bitmap(ImagePath + "photos-40x40.png");
-                    tile.SmallImage.Scale140Percent.Image = new Bitmap(ImagePath + "photos-40x40.png");
-                    tile.SmallImage.Scale180Percent.Image = new Bitmap(ImagePath + "photos-56x56.png");
+                    tile.SmallImage.Scale140Percent.Image = new Bitmap(ImagePath + "photos-56x56.png");
+                    tile.SmallImage.Scale180Percent.Image = new Bitmap(ImagePath + "photos-72x72.png");
                     tile.SmallImage.Scale80Percent.Image = new Bitmap(ImagePath + "photos-32x32.png");
 
                 }

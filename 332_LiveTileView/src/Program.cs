@@ -18,6 +18,7 @@ namespace LiveTileView
             if (themeStream != null)
             {
                 StyleManager.Load(themeStream);
+                themeStream.Dispose();
             }
 
             Application.EnableVisualStyles();

@@ -163,10 +163,11 @@ Partial Public Class SamplesForm
 
     Private Sub SamplesForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' When no theme stream is found, styling is skipped and the form keeps its default look.
-        Dim strm As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+        Using strm As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
 
-        ' Set the UltraToolbarsManager (and 2010 form style) Theme
-        If strm IsNot Nothing Then Infragistics.Win.AppStyling.StyleManager.Load(strm)
+            ' Set the UltraToolbarsManager (and 2010 form style) Theme
+            If strm IsNot Nothing Then Infragistics.Win.AppStyling.StyleManager.Load(strm)
+        End Using
 
         InitializeSample()
         InitializeUI()

@@ -15,11 +15,13 @@ namespace RadialMenuProperties
         {
             // The theme is loaded only if it is found. Otherwise the app runs with the default
             // look.
-            var theme = ResourceManager.GetTheme("SampleBrowser.isl");
-            if (theme != null)
+            using (var theme = ResourceManager.GetTheme("SampleBrowser.isl"))
             {
-                // Loaded before the form is created so the controls pick up the style.
-                StyleManager.Load(theme);
+                if (theme != null)
+                {
+                    // Loaded before the form is created so the controls pick up the style.
+                    StyleManager.Load(theme);
+                }
             }
 
             Application.EnableVisualStyles();

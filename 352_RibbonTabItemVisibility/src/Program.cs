@@ -20,7 +20,7 @@ namespace RibbonTabItemVisibility
             //    in Sample Explorer as ISL is required with its lookless controls.
             #region Infragistics - ISL Handling
             //
-            Stream isl = ResourceManager.GetTheme("SampleBrowser.isl", null);if (isl != null) { StyleManager.Load(isl); }
+            using (Stream isl = ResourceManager.GetTheme("SampleBrowser.isl", null)) { if (isl != null) { StyleManager.Load(isl); } }
             #endregion
 
             Application.EnableVisualStyles();

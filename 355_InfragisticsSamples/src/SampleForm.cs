@@ -144,11 +144,11 @@ namespace Infragistics.Samples
                 {
                     var data = item as SportsData;
                     if (data != null)
+                    {
                         sum += data.Budget;
-
-                    // Every item counts toward the divisor, including one that is not SportsData
-                    // and adds nothing to the sum.
-                    count++;
+                        // The divisor is the number of players; other items add to neither total.
+                        count += data.Players;
+                    }
                 }
                 // This is double division, so with no items it yields NaN rather than throwing.
                 e.Value = sum / count;
@@ -440,10 +440,12 @@ namespace Infragistics.Samples
         {
             // The theme is loaded before any form exists so its styles apply from the first paint.
             // When the stream is null, the application runs with default styling.
-            var stream = ResourceManager.GetTheme("SampleBrowser.isl");
-            if (stream != null)
+            using (var stream = ResourceManager.GetTheme("SampleBrowser.isl"))
             {
-                Infragistics.Win.AppStyling.StyleManager.Load(stream);
+                if (stream != null)
+                {
+                    Infragistics.Win.AppStyling.StyleManager.Load(stream);
+                }
             }
             Application.EnableVisualStyles();
             // This must be called before the first window is created, otherwise WinForms throws.

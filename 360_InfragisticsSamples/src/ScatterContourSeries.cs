@@ -436,10 +436,12 @@ namespace Infragistics.Samples
         {
             // The theme is loaded before any form exists so the first form picks up the style.
             // When no theme is found, the default look is kept.
-            System.IO.Stream currentTheme = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", null);
+            using (System.IO.Stream currentTheme = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", null))
+            {
 
-            if (currentTheme != null)
-                Infragistics.Win.AppStyling.StyleManager.Load(currentTheme);
+                if (currentTheme != null)
+                    Infragistics.Win.AppStyling.StyleManager.Load(currentTheme);
+            }
 
             // Both calls must run before the first window is created.
             // SetCompatibleTextRenderingDefault throws once a window exists.

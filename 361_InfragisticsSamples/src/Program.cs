@@ -17,10 +17,12 @@ namespace Infragistics.Samples
         {
             // The theme is optional. When GetTheme returns null, the app runs with default
             // styling.
-            System.IO.Stream colorTheme = ResourceManager.GetTheme("SampleBrowser.isl", null);
-            if (colorTheme != null)
+            using (System.IO.Stream colorTheme = ResourceManager.GetTheme("SampleBrowser.isl", null))
             {
-                StyleManager.Load(colorTheme);
+                if (colorTheme != null)
+                {
+                    StyleManager.Load(colorTheme);
+                }
             }
 
             // Both calls must come before the first window is created, so they stay ahead of

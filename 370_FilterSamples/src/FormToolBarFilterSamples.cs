@@ -395,6 +395,8 @@ namespace FilterSamples
                     ResetToolBarsManagerCreationFilter();
                     break;
                 case "tabControlDraw":
+                    checkBoxToolSeparatorDrawFilter.Checked = false;
+                    checkBoxLogoDrawFilter.Checked = false;
                     ResetToolBarsManagerDrawFilter();
                     break;
                 case "tabControlCreation":

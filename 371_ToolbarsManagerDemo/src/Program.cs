@@ -15,9 +15,11 @@ namespace ToolbarsManagerDemo
         static void Main()
         {
             // A null stream means no theme resource; the app then runs with default styling.
-            Stream theme = ResourceManager.GetTheme("SampleBrowser.isl", null);
-            if (theme != null)
-                StyleManager.Load(theme);
+            using (Stream theme = ResourceManager.GetTheme("SampleBrowser.isl", null))
+            {
+                if (theme != null)
+                    StyleManager.Load(theme);
+            }
             Application.EnableVisualStyles();
             // Must run before the first window is created, or it throws.
             Application.SetCompatibleTextRenderingDefault(false);

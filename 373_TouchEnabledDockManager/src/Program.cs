@@ -23,10 +23,12 @@ namespace TouchEnabledDockManager
         {
             // The theme is optional; with no stream the app keeps the default look. It is loaded
             // before any form exists, so the first form already uses it.
-            Stream themeStream = ResourceManager.GetTheme("SampleBrowser.isl", null);
-            if (themeStream != null)
+            using (Stream themeStream = ResourceManager.GetTheme("SampleBrowser.isl", null))
             {
-                StyleManager.Load(themeStream);
+                if (themeStream != null)
+                {
+                    StyleManager.Load(themeStream);
+                }
             }
             Application.EnableVisualStyles();
             Application.SetCompatibleTextRenderingDefault(false);

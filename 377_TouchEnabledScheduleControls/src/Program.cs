@@ -19,14 +19,16 @@ namespace TouchEnabledScheduleControls
         static void Main()
         {
             // Load the theme file that is bundled with the sample, if there is one.
-            Stream themeStream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", null);
-            // GetTheme returns null when no theme is bundled; the sample then runs with default
-            // styling instead of failing.
-            if (themeStream != null)
+            using (Stream themeStream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", null))
             {
-                // Loading the style library before Application.Run means controls built in the
-                // form constructor pick up the theme when first shown.
-                StyleManager.Load(themeStream);
+                // GetTheme returns null when no theme is bundled; the sample then runs with default
+                // styling instead of failing.
+                if (themeStream != null)
+                {
+                    // Loading the style library before Application.Run means controls built in the
+                    // form constructor pick up the theme when first shown.
+                    StyleManager.Load(themeStream);
+                }
             }
 
             // Both calls must come before any window is created; SetCompatibleTextRenderingDefault

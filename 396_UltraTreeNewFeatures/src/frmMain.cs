@@ -129,7 +129,7 @@ namespace UltraTree_NewFeatures
 			NewFeatureItem feature = (NewFeatureItem)listBox1.SelectedItem;
 			Screen screen = Screen.FromRectangle(new Rectangle(this.Location, this.Size));
 			int borderDistanceMain = this.Location.X + this.Width;
-			if (borderDistanceMain < screen.Bounds.Width)
+			if (borderDistanceMain + cp.Width <= screen.Bounds.Right)
 				cp.ShowMe(this, ultraTree1, feature, new Point(borderDistanceMain, this.Location.Y));
 			else
 				cp.ShowMe(this, ultraTree1, feature, this.Location);

@@ -66,7 +66,7 @@ Partial Class AxisLabelLayout
     Private WithEvents chart4_axisXLabelsLayoutBehavior As Infragistics.Win.UltraWinEditors.UltraComboEditor
     Private ultraLabel1 As Infragistics.Win.Misc.UltraLabel
 
-	Protected Overloads Sub Dispose(ByVal disposing As Boolean)
+	Protected Overrides Sub Dispose(ByVal disposing As Boolean)
 		If disposing Then
 			If components IsNot Nothing Then
 				components.Dispose()

@@ -22,7 +22,7 @@ Namespace Composite
 		Private label4 As System.Windows.Forms.Label
 		Private components As System.ComponentModel.Container = Nothing
 
-		Protected Sub Dispose(ByVal disposing As Boolean)
+		Protected Overrides Sub Dispose(ByVal disposing As Boolean)
 			If disposing AndAlso (Not Me.components Is Nothing) Then
 				Me.components.Dispose()
 			End If

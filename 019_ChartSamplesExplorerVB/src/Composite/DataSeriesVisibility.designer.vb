@@ -14,7 +14,7 @@ Partial Class DataSeriesVisibility
     Public Sub New()
         InitializeComponent()
     End Sub
-    Protected Sub Dispose(disposing As Boolean)
+    Protected Overrides Sub Dispose(disposing As Boolean)
         If disposing AndAlso (components IsNot Nothing) Then
             components.Dispose()
         End If

@@ -6,7 +6,7 @@ Partial Class TwoDBubbleScatterGallery
     ''' Clean up any resources being used.
     ''' </summary>
     ''' <param name="disposing"></param>
-    Protected Sub Dispose(disposing As Boolean)
+    Protected Overrides Sub Dispose(disposing As Boolean)
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()
         End If

@@ -2,7 +2,7 @@ Namespace Gallery
 Partial Class TwoDLineSplineGallery
     Inherits System.Windows.Forms.Form
 
-    Protected Overloads Sub Dispose(ByVal disposing As Boolean)
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
 
             If Not (components Is Nothing) Then

@@ -515,10 +515,12 @@ namespace TrackBarDemo
         {
             // The theme is applied only when the resource stream is found. Otherwise the controls
             // keep their default look. Loading must happen before the form is created and run.
-            Stream stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", null);
-            if (stream != null)
+            using (Stream stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", null))
             {
-                Infragistics.Win.AppStyling.StyleManager.Load(stream);
+                if (stream != null)
+                {
+                    Infragistics.Win.AppStyling.StyleManager.Load(stream);
+                }
             }
 
             Application.EnableVisualStyles();

@@ -573,11 +573,11 @@ namespace BindingDynamicData
             /// <returns>Stock data point</returns>
             public static DynamicDataPoint GenerateDataPoint()
             {
-                // On an empty Data list this index is -1 and the list indexer throws. The existing
-                // last point's Item is changed in place before the new point is built from it.
+                // On an empty Data list this index is -1 and the list indexer throws.
                 DynamicDataPoint lastDataPoint = DynamicDataGenerator.Data[DynamicDataGenerator.Data.Count - 1];
-                lastDataPoint.Item = DynamicDataGenerator.Data.Count;
-                return GenerateDataPoint(lastDataPoint);
+                DynamicDataPoint newDataPoint = GenerateDataPoint(lastDataPoint);
+                newDataPoint.Item = DynamicDataGenerator.Data.Count;
+                return newDataPoint;
             }
 
             /// <summary>

@@ -15,11 +15,13 @@ namespace TouchEnabledToolbarsManager
 		static void Main()
 		{
 			
-			System.IO.Stream theme = ResourceManager.GetTheme("SampleBrowser.isl");
-			// Without a bundled theme, the default styling stays.
-			if (theme != null)
+			using (System.IO.Stream theme = ResourceManager.GetTheme("SampleBrowser.isl"))
 			{
-			StyleManager.Load(theme);
+				// Without a bundled theme, the default styling stays.
+				if (theme != null)
+				{
+				StyleManager.Load(theme);
+				}
 			}
 			
 			Application.EnableVisualStyles();

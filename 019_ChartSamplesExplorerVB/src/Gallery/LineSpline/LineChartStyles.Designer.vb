@@ -3,7 +3,7 @@ Namespace Gallery.LineSpline
 		Inherits System.Windows.Forms.Form
 
 		'Form overrides dispose to clean up the component list.
-		Protected Overloads Sub Dispose(ByVal disposing As Boolean)
+		Protected Overrides Sub Dispose(ByVal disposing As Boolean)
 
 			If disposing Then
 				If Not (components Is Nothing) Then

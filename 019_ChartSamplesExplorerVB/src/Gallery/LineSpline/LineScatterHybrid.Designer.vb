@@ -8,7 +8,7 @@ Partial Class LineScatterHybrid
 	''' <summary>
 	''' Clean up any resources being used.
 	''' </summary>
-	Protected Overloads Sub Dispose(ByVal disposing As Boolean)
+	Protected Overrides Sub Dispose(ByVal disposing As Boolean)
 		If disposing AndAlso (components IsNot Nothing) Then
 			components.Dispose()
 		End If

@@ -13,7 +13,7 @@ Namespace Gallery.Statistical
 		''' <summary>
 		''' Clean up any resources being used.
 		''' </summary>
-		Protected Overloads Sub Dispose(disposing As Boolean)
+		Protected Overrides Sub Dispose(disposing As Boolean)
 			If disposing AndAlso (components IsNot Nothing) Then
 				components.Dispose()
 			End If

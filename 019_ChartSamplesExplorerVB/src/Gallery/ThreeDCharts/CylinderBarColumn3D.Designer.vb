@@ -13,7 +13,7 @@ Partial Class CylinderBarColumn3D
 	Private ultraChart2 As Infragistics.Win.UltraWinChart.UltraChart
 	Private ultraLabel1 As Infragistics.Win.Misc.UltraLabel
 
-	Protected Overloads Sub Dispose(ByVal disposing As Boolean)
+	Protected Overrides Sub Dispose(ByVal disposing As Boolean)
 		If disposing Then
 			If (Me.components IsNot Nothing) Then
 				Me.components.Dispose()

@@ -41,7 +41,7 @@ Public Class CylinderBarColumn3D
 	Private Sub CylinderBarColumn3D_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
 		' Each chart gets half the form width minus both margins and is kept square. For example,
 		' with Width 800 and margins of 10 and 10, 800/2 - 20 = 380.
-		Dim ChartSize As Integer = CInt(Me.Width / 2 - Config.LeftMargin - Config.RightMargin)
+		Dim ChartSize As Integer = CInt(Me.ClientSize.Width / 2 - Config.LeftMargin - Config.RightMargin)
 
 		ultraChart1.Left = Config.LeftMargin
 		ultraChart1.Width = ChartSize

@@ -33,7 +33,7 @@ Namespace Gallery.ThreeDCharts
 		Private Sub StackedCylinderBarColumn3D_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Resize
 			' Width / 2 is floating-point division and CInt rounds half to even; a form 800 wide
 			' with margins of 10 and 10 gives 400 - 20 = 380.
-			Dim ChartWidth As Integer = CInt(Me.Width / 2 - Config.LeftMargin - Config.RightMargin)
+			Dim ChartWidth As Integer = CInt(Me.ClientSize.Width / 2 - Config.LeftMargin - Config.RightMargin)
 			Me.ultraChart1.Left = Config.LeftMargin
 			Me.ultraChart1.Width = ChartWidth
 			' Height follows width so each chart stays square.

@@ -24,10 +24,11 @@ Namespace Infragistics.Samples
 
         Private Sub Form1Load(ByVal sender As Object, ByVal e As EventArgs)
             ' GetTheme can return Nothing; the form then keeps its unstyled look.
-            Dim stm As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-            If stm IsNot Nothing Then
-                Infragistics.Win.AppStyling.StyleManager.Load(stm)
-            End If
+            Using stm As System.IO.Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+                If stm IsNot Nothing Then
+                    Infragistics.Win.AppStyling.StyleManager.Load(stm)
+                End If
+            End Using
             ' Initialize texts on the UI.
             Me.InitializeForm()
 

@@ -9,9 +9,10 @@ Public Class SampleForm
 
     Private Sub Form1Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' load the theme file into the application
-        Dim _ThemeStream As System.IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' Without the theme resource the form keeps its default look.
-        If _ThemeStream IsNot Nothing Then StyleManager.Load(_ThemeStream)
+        Using _ThemeStream As System.IO.Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' Without the theme resource the form keeps its default look.
+            If _ThemeStream IsNot Nothing Then StyleManager.Load(_ThemeStream)
+        End Using
 
         ' hook up events
         AddHandler chkAutoFitColumns.CheckStateChanged, AddressOf chkAutoFitColumns_CheckedChanged

@@ -20,10 +20,11 @@ Public Partial Class SampleForm
 
 	Private Sub Form1Load(ByVal sender As Object, ByVal e As EventArgs)
 		' With no theme stream, the form keeps its default styling.
-		Dim theme As Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-		If theme IsNot Nothing Then
-			Infragistics.Win.AppStyling.StyleManager.Load(theme)
-		End If
+		Using theme As Stream = Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+			If theme IsNot Nothing Then
+				Infragistics.Win.AppStyling.StyleManager.Load(theme)
+			End If
+		End Using
 
 		InitializeForm()
 		InitializeControls()

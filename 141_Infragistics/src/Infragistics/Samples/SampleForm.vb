@@ -32,11 +32,12 @@ Partial Public Class SampleForm
 	Private Sub Form1Load(ByVal sender As Object, ByVal e As EventArgs)
 
 		' Load the application theme.
-		Dim islStream As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-		' If the theme resource is missing, the form keeps its default styling.
-		If islStream IsNot Nothing Then
-			StyleManager.Load(islStream)
-		End If
+		Using islStream As Stream = Infragistics.Extension.ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+			' If the theme resource is missing, the form keeps its default styling.
+			If islStream IsNot Nothing Then
+				StyleManager.Load(islStream)
+			End If
+		End Using
 
 		' Now create the right look to the form
 		Me.InitializeForm()

@@ -29,11 +29,12 @@ Partial Public Class SampleForm
     Private Sub Form1Load(sender As Object, e As EventArgs)
 
         ' This sample browser requires the custom theme
-        Dim stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
-        ' Without the theme resource the form keeps its default styling.
-        If stream IsNot Nothing Then
-            StyleManager.Load(stream)
-        End If
+        Using stream = ResourceManager.GetTheme("SampleBrowser.isl", Nothing)
+            ' Without the theme resource the form keeps its default styling.
+            If stream IsNot Nothing Then
+                StyleManager.Load(stream)
+            End If
+        End Using
 
         Me.InitializeForm()
 

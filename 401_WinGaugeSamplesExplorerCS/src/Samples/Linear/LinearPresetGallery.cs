@@ -40,7 +40,7 @@ namespace WinGaugeSamplesExplorerCS.Samples.Linear
             // 
             this.ultraExpandableGroupBox1.Controls.Add(this.ultraExpandableGroupBoxPanel1);
             resources.ApplyResources(this.ultraExpandableGroupBox1, "ultraExpandableGroupBox1");
-            this.ultraExpandableGroupBox1.ExpandedSize = new System.Drawing.Size(0, 0);
+            this.ultraExpandableGroupBox1.ExpandedSize = this.ultraExpandableGroupBox1.Size;
             this.ultraExpandableGroupBox1.Name = "ultraExpandableGroupBox1";
             // 
             // ultraExpandableGroupBoxPanel1

@@ -264,8 +264,8 @@ namespace Infragistics.Guidance.Documents
 
             // This Graphics takes System.Drawing types (Pens, Rectangle), whereas the canvas calls
             // below take the report library's own Pen, Brush and Color.
-            System.Drawing.Graphics g = canvas.CreateGraphics();
-            g.DrawRectangle(System.Drawing.Pens.Green, new System.Drawing.Rectangle(10, 10, 20, 20));
+            using (System.Drawing.Graphics g = canvas.CreateGraphics())
+                g.DrawRectangle(System.Drawing.Pens.Green, new System.Drawing.Rectangle(10, 10, 20, 20));
 
             // The hyperlink area added below uses the same x, y, width and height as this
             // rectangle (50, 50, 175, 100), so the whole rectangle is clickable. If the rectangle
@@ -461,29 +461,34 @@ namespace Infragistics.Guidance.Documents
             FileBuffer buffer = new FileBuffer("buffer.dat");
             report.FileBuffer = buffer;
 
-            // i runs from 1 to 24, giving 24 captioned copies of the same image.
-            for (int i = 1; i < 25; i++)
+            try
             {
-                IText text = section.AddText();
-                text.Style = normalStyle;
-                text.Margins.Bottom = 10;
-                text.AddContent(Strings.Shared_Image + " " + i.ToString());
+                // i runs from 1 to 24, giving 24 captioned copies of the same image.
+                for (int i = 1; i < 25; i++)
+                {
+                    IText text = section.AddText();
+                    text.Style = normalStyle;
+                    text.Margins.Bottom = 10;
+                    text.AddContent(Strings.Shared_Image + " " + i.ToString());
 
-                Infragistics.Documents.Reports.Graphics.Image image = new Infragistics.Documents.Reports.Graphics.Image(Application.StartupPath.TrimEnd(_binSuffix) + "Resources\\image.jpg");
-                // All 24 images go through the one buffer that was assigned to the report before
-                // the loop.
-                image.Attach(buffer);
+                    Infragistics.Documents.Reports.Graphics.Image image = new Infragistics.Documents.Reports.Graphics.Image(Application.StartupPath.TrimEnd(_binSuffix) + "Resources\\image.jpg");
+                    // All 24 images go through the one buffer that was assigned to the report before
+                    // the loop.
+                    image.Attach(buffer);
 
-                IImage img = section.AddImage(image);
-                img.Margins.Bottom = 25;
+                    IImage img = section.AddImage(image);
+                    img.Margins.Bottom = 25;
+                }
+
+                this.PublishReport();
+                this.OpenReport();
             }
-
-            this.PublishReport();
-            this.OpenReport();
-
-            // The buffer is closed only after Publish, because the images attached to it are still
-            // needed while the document is written.
-            buffer.Close();
+            finally
+            {
+                // The buffer is closed only after Publish, because the images attached to it are still
+                // needed while the document is written.
+                buffer.Close();
+            }
         }
 
         private void Flow_Click(object sender, EventArgs e)

@@ -424,10 +424,9 @@ Partial Public Class Main
 
         ' Define a style that uses the "Gill Sans" font, with a font file path given for lookup.
         Dim style As Global.Infragistics.Documents.Reports.Report.Text.Style
-        ' The font file path is relative and, unlike the image paths in LightweightElements_Click,
-        ' is not built from Application.StartupPath. Whether it is found depends on the directory
-        ' it is resolved against.
-        style = New Global.Infragistics.Documents.Reports.Report.Text.Style(New Global.Infragistics.Documents.Reports.Graphics.Font("Gill Sans", 50, Global.Infragistics.Documents.Reports.Graphics.FontStyle.Bold, "../Resources/font.ttf"), Global.Infragistics.Documents.Reports.Graphics.Brushes.DarkTurquoise)
+        ' The font file path is built from Application.StartupPath, going up one folder to
+        ' Resources, so the working directory does not change which file is found.
+        style = New Global.Infragistics.Documents.Reports.Report.Text.Style(New Global.Infragistics.Documents.Reports.Graphics.Font("Gill Sans", 50, Global.Infragistics.Documents.Reports.Graphics.FontStyle.Bold, System.IO.Path.Combine(Application.StartupPath, "../Resources/font.ttf")), Global.Infragistics.Documents.Reports.Graphics.Brushes.DarkTurquoise)
         section.AddText().Style = style
 
         AddContentToReport(My.Resources.LocalFonts_Description, style)
@@ -440,7 +439,7 @@ Partial Public Class Main
 
     ''' <summary>
     ''' Adds a caption and a WMF image at a fixed width of 300, then publishes and opens the report.
-    ''' Like the font path, the metafile path is relative and not based on StartupPath.
+    ''' Like the font path, the metafile path is built from StartupPath.
     ''' </summary>
     Private Sub MetafileImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MetafileImage.Click
 
@@ -454,7 +453,7 @@ Partial Public Class Main
         caption.AddContent(My.Resources.MetafileImage_Metafile)
 
         ' Add the metafile image to the section with a fixed width.
-        Dim wmf As IMetafile = section.AddMetafile(New Metafile("../Resources/image.wmf"))
+        Dim wmf As IMetafile = section.AddMetafile(New Metafile(System.IO.Path.Combine(Application.StartupPath, "../Resources/image.wmf")))
         wmf.Width = New FixedWidth(300)
 
         ' Publish the file
