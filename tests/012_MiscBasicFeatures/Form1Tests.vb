@@ -194,4 +194,15 @@ Public Class Form1Tests
         Assert.IsType(Of Infragistics.Win.UltraWinSchedule.UltraMonthViewSingle)(Bar.Groups(0).Container.Controls(0))
     End Sub
 
+    <Fact>
+    Public Sub Issue230ControlContainerStyle_WithAllGroupsRemoved()
+        For i = 1 To 5
+            Click("cmdRemoveGroup")
+        Next
+        Assert.Equal(0, Bar.Groups.Count)
+
+        Find(Of ComboBox)("coGroupStyle").SelectedIndex = 6
+        Assert.Equal(GroupStyle.ControlContainer, Bar.GroupSettings.Style)
+    End Sub
+
 End Class

@@ -62,7 +62,7 @@ Public Class ChartSampleTests
     Public Sub Resize_PlacesTheTwoChartsSideBySide()
         Dim sample = Show(New BarColumn3D())
         Try
-            sample.Width = 800
+            sample.ClientSize = New Size(800, sample.ClientSize.Height)
             Dim first = Find(Of UltraChart)(sample, "ultraChart1")
             Dim second = Find(Of UltraChart)(sample, "ultraChart2")
             Assert.Equal(380, first.Width)
@@ -168,7 +168,7 @@ Public Class ChartSampleTests
             Assert.Equal(New String() {"columnLayer", "scatterLayer"}, legend.ChartLayers.Select(Function(l) l.Key).ToArray())
 
             Find(Of UltraComboEditor)(sample, "legendPositionEditor").Text = "Left"
-            Assert.Equal(New Rectangle(0, 5, 34, 20), legend.Bounds)
+            Assert.Equal(New Rectangle(0, 5, 30, 20), legend.Bounds)
             Assert.Equal(New Rectangle(30, 0, 70, 100), composite.ChartAreas(0).Bounds)
 
             Find(Of UltraColorPicker)(sample, "legendFillColorEditor").Color = Color.Khaki

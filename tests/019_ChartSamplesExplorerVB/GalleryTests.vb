@@ -42,6 +42,27 @@ Public Class GalleryTests
         End Try
     End Sub
 
+    ''' <summary>Hovering frees the font it replaces, and never the form's own font that the captions share.</summary>
+    <Fact>
+    Public Sub Issue230HoverFreesTheReplacedFont()
+        Dim gallery As Form = Show(New TwoDAreaGallery())
+        Try
+            Dim first = Find(Of Label)(gallery, "label1")
+            Raise(first, "OnMouseEnter")
+            Dim underlined = first.Font
+            Raise(first, "OnMouseLeave")
+            Assert.Throws(Of ArgumentException)(Function() underlined.GetHeight())
+
+            Dim second = Find(Of Label)(gallery, "label2")
+            Raise(second, "OnMouseEnter")
+            Raise(second, "OnMouseLeave")
+            Assert.True(gallery.Font.GetHeight() > 0)
+            Assert.True(second.Font.GetHeight() > 0)
+        Finally
+            Close(gallery)
+        End Try
+    End Sub
+
     ''' <summary>A tile opens the catalogue entry its Tag names, through the navigation tree of the explorer.</summary>
     <Theory>
     <InlineData(GetType(TwoDChartGallery), "2DAreaGallery", GetType(TwoDAreaGallery))>

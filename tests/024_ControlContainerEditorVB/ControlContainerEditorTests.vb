@@ -278,4 +278,22 @@ Public Class HostedControlsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Issue230NumberControl_UpFromEmpty()
+        Using control As New NumberControl()
+            control.Value = Nothing
+            DirectCast(control.Controls.Find("btnUp", True).Single(), Button).PerformClick()
+            Assert.Equal(1, control.Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Issue230DateTimeControl_KeepsTheGivenDate()
+        Using control As New DateTimeUC()
+            Dim value = New Date(2009, 5, 21, 9, 15, 30).AddMilliseconds(500)
+            control.Date = value
+            Assert.Equal(value, control.Date)
+        End Using
+    End Sub
+
 End Class

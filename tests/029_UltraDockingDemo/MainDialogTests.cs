@@ -200,18 +200,32 @@ namespace UltraDockingDemo.Tests
             string file = Path.Combine(Path.GetTempPath(), "s2_029_bad_" + Guid.NewGuid().ToString("N") + ".udm");
             File.WriteAllText(file, "<NotALayout />");
             EventHandler answer = AnswerFileDialog(file);
+            int boxes = 0;
+            EventHandler boxAnswer = null;
+            boxAnswer = (sender, e) =>
+            {
+                Form box = Application.OpenForms.Cast<Form>().FirstOrDefault(f => f.GetType().Name == "MessageBoxForm" && f.Visible);
+                if (box == null)
+                    return;
+                Application.Idle -= boxAnswer;
+                boxes++;
+                box.Close();
+            };
             try
             {
                 this.Pane("Class View").Close();
                 Application.Idle += answer;
+                Application.Idle += boxAnswer;
                 this.Field<MenuItem>("menuItemLoadLayout").PerformClick();
 
                 Assert.True(this.Pane("Class View").Closed);
                 Assert.Equal(WindowStyle.Office2007, this.Manager.WindowStyle);
+                Assert.Equal(1, boxes);
             }
             finally
             {
                 Application.Idle -= answer;
+                Application.Idle -= boxAnswer;
                 File.Delete(file);
             }
         }

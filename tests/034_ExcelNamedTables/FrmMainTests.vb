@@ -86,12 +86,19 @@ Public Class FrmMainTests
                      fileName.Text = file
                      DirectCast(GetType(FileDialog).GetField("openSaveButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog), Button).PerformClick()
                  End Sub
+        ' Where no program opens the saved file, the message that says so is answered.
+        Dim closeBox As EventHandler = Sub(s, e)
+                                           Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
+                                           If box IsNot Nothing Then box.Close()
+                                       End Sub
         Try
             AddHandler Application.Idle, answer
+            AddHandler Application.Idle, closeBox
             Find(Of UltraButton)("btnExportModifications").PerformClick()
             check(file)
         Finally
             RemoveHandler Application.Idle, answer
+            RemoveHandler Application.Idle, closeBox
             If System.IO.File.Exists(file) Then System.IO.File.Delete(file)
         End Try
     End Sub

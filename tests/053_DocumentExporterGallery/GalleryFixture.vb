@@ -2,10 +2,10 @@ Imports System.IO
 Imports System.Windows.Forms
 
 ''' <summary>
-''' Gives the gallery the folders it reads: a working folder "bin" with "../Resources" beside it
-''' (the converters, local font and metafile paths are relative to the working folder), and
+''' Gives the gallery the folders it reads: a working folder "bin" with "../Resources" beside it,
 ''' "Resources" where the program looks from its start path (the start path less a trailing
-''' "bin", then "Resources\..."), filled from the built gallery's Resources while the tests run.
+''' "bin", then "Resources\..."), and "../Resources" from its start path (the converters, local
+''' font and metafile paths), filled from the built gallery's Resources while the tests run.
 ''' </summary>
 Public Class GalleryFixture
     Implements IDisposable
@@ -14,6 +14,8 @@ Public Class GalleryFixture
     Private ReadOnly _root As String = Path.Combine(Path.GetTempPath(), "hw-gallery-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly _startupResources As String
     Private ReadOnly _createdStartupResources As Boolean
+    Private ReadOnly _startupParentResources As String = Path.GetFullPath(Path.Combine(Application.StartupPath, "../Resources"))
+    Private ReadOnly _createdStartupParentResources As Boolean
 
     Public Sub New()
         Dim resources As String = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(GalleryFixture).Assembly.Location), "../../../Samples/bin/053_DocumentExporterGallery/Resources"))
@@ -24,6 +26,10 @@ Public Class GalleryFixture
         If Not Directory.Exists(_startupResources) Then
             Copy(resources, _startupResources)
             _createdStartupResources = True
+        End If
+        If Not Directory.Exists(_startupParentResources) Then
+            Copy(resources, _startupParentResources)
+            _createdStartupParentResources = True
         End If
     End Sub
 
@@ -43,6 +49,7 @@ Public Class GalleryFixture
     Public Sub Dispose() Implements IDisposable.Dispose
         Environment.CurrentDirectory = _oldDirectory
         If _createdStartupResources Then Directory.Delete(_startupResources, True)
+        If _createdStartupParentResources Then Directory.Delete(_startupParentResources, True)
         Directory.Delete(_root, True)
     End Sub
 End Class

@@ -355,6 +355,19 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub Issue230ConvertersFromAnotherFolder()
+        Dim elsewhere As String = Path.Combine(_fixture.WorkingFolder, "elsewhere", "deeper")
+        Directory.CreateDirectory(elsewhere)
+        Dim old As String = Environment.CurrentDirectory
+        Environment.CurrentDirectory = elsewhere
+        Try
+            AssertWrites("Converters_Click", "A larger blue font.", "A centred red paragraph.", "Each line becomes a text of the report.")
+        Finally
+            Environment.CurrentDirectory = old
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FileBufferWritesEachImage()
         AssertWrites("FileBuffer_Click", Res.Shared_Image & "1", Res.Shared_Image & "24")
     End Sub

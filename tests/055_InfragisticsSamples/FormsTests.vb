@@ -157,6 +157,27 @@ Public Class FormsTests
     End Sub
 
     <Fact>
+    Public Sub Issue230WhiteBoardSaveWithoutExtension()
+        Dim file As String = Path.Combine(Path.GetTempPath(), "ht055-board-noext")
+        IO.File.Delete(file)
+        Dim main As New MainForm()
+        Try
+            main.Show()
+            Dim board As Form = CType(Activator.CreateInstance(PartType("WhiteBoardForm")), Form)
+            board.MdiParent = main
+            board.Show()
+            Application.DoEvents()
+            board.GetType().GetField("FullFileName").SetValue(board, file)
+            Click(board, "WhiteBoardUltraToolbarsManager_ToolClick", "Save")
+            Assert.True(IO.File.Exists(file))
+            Assert.EndsWith("ht055-board-noext", board.Text)
+        Finally
+            main.Dispose()
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub GanttView_LoadsTheProject_ResourcesBoxAddsOwners_DragCombosSetTheChart()
         Dim form As Form = Shown("GanttView")
         Try

@@ -41,7 +41,7 @@ Public Class GanttViewTests
                 Check(form, "chkDependences", False)
                 Assert.Equal(0, mockUp.Dependencies.Count)
                 Check(form, "chkConstraint", False)
-                Assert.Equal(TaskConstraint.AsLateAsPossible, budget.Constraint)
+                Assert.Equal(TaskConstraint.AsSoonAsPossible, budget.Constraint)
                 Check(form, "chkPercentComplete", False)
                 Assert.Equal(0.0F, budget.PercentComplete)
                 Check(form, "chkMilestone", False)

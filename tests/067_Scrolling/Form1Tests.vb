@@ -53,4 +53,19 @@ Public Class Form1Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Issue230ScrollToLastRowWithNoRows()
+        Dim form As New Form1()
+        Try
+            form.Show()
+            form.RetrieveData.PerformClick()
+            form.UltraGrid1.DataSource = CType(form.UltraGrid1.DataSource, DataSet).Clone()
+            Assert.Equal(0, form.UltraGrid1.Rows.Count)
+            form.ScrollToLastRow.PerformClick()
+            Assert.Null(form.UltraGrid1.ActiveRow)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -139,17 +139,54 @@ Public Class MainDialogTests
         End Try
     End Sub
 
+    ' Closes the next message box and keeps its text.
+    Private Shared Function AnswerMessageBox(shown As List(Of String)) As EventHandler
+        Dim answer As EventHandler = Nothing
+        answer = Sub(sender, e)
+                     Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
+                     If box Is Nothing Then Return
+                     RemoveHandler Application.Idle, answer
+                     shown.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
+                     box.Close()
+                 End Sub
+        Return answer
+    End Function
+
     <Fact>
     Public Sub LoadLayout_OfAFileThatIsNoLayout_LeavesTheLayoutAsItWas()
         Dim file = Path.Combine(Path.GetTempPath(), "ha_075_bad_" & Guid.NewGuid().ToString("N") & ".xml")
         IO.File.WriteAllText(file, "<NotALayout />")
         Dim answer = AnswerFileDialog(file)
+        Dim shown As New List(Of String)
+        Dim boxAnswer = AnswerMessageBox(shown)
         Try
             Pane("Class View").Close()
             AddHandler Application.Idle, answer
+            AddHandler Application.Idle, boxAnswer
             dialog.menuItemLoadLayout.PerformClick()
             Assert.True(Pane("Class View").Closed)
             Assert.Equal(WindowStyle.Office2003, Manager.WindowStyle)
+            ' Issue 230: the error is shown, not dropped.
+            Assert.Single(shown)
+        Finally
+            RemoveHandler Application.Idle, answer
+            RemoveHandler Application.Idle, boxAnswer
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Issue230SaveLayoutOverALongerFile()
+        Dim file = Path.Combine(Path.GetTempPath(), "ha_075_long_" & Guid.NewGuid().ToString("N") & ".xml")
+        IO.File.WriteAllText(file, New String("x"c, 200000))
+        Dim answer = AnswerFileDialog(file)
+        Try
+            dialog.saveFileDialog1.OverwritePrompt = False
+            AddHandler Application.Idle, answer
+            dialog.menuItemSaveLayout.PerformClick()
+            Dim saved As New Xml.XmlDocument()
+            saved.Load(file)
+            Assert.Equal("DockManagerLayout", saved.DocumentElement.Name)
         Finally
             RemoveHandler Application.Idle, answer
             IO.File.Delete(file)

@@ -151,4 +151,13 @@ Public Class Form1Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Issue230ListItemsHaveOneKeyEach()
+        Using form As New Form1()
+            form.Show()
+            Assert.Equal("Value 5", form.UltraListView1.Items(4).Key)
+            Assert.Equal(5, form.UltraListView1.Items.Select(Function(i) i.Key).Distinct().Count())
+        End Using
+    End Sub
+
 End Class

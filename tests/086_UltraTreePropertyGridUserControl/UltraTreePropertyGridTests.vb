@@ -161,4 +161,19 @@ Public Class UltraTreePropertyGridTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Issue230ClickingAPropertyNode_ShowsItsNameAndDescription()
+        grid.SelectedObject = New Car()
+        ClickTool("Categorized")
+        Dim tree = grid.ultraTree1
+        Dim node = tree.Nodes("Power").Nodes(0)
+        tree.GetNodeFromPoint(0, 0)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, node.Bounds.Left + 20, node.Bounds.Top + node.Bounds.Height \ 2, 0)
+        For Each method In {"OnMouseDown", "OnMouseUp"}
+            GetType(Control).GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(tree, New Object() {e})
+        Next
+        Assert.Equal("Engine", grid.lblPropertyName.Text)
+        Assert.Equal("The car's engine.", grid.lblDescription.Text)
+    End Sub
+
 End Class

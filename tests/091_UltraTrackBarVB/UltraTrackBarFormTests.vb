@@ -165,4 +165,15 @@ Public Class UltraTrackBarFormTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Issue230ScaleStepFromAHighOnesDigit_LandsOnTheNextTen()
+        Using form As New UltraTrackBarForm()
+            form.Show()
+            Dim scale = F(Of UltraTrackBar)(form, "utbScale")
+            scale.Value = 127
+            PressKey(scale, Keys.Right)
+            Assert.Equal(140, scale.Value)
+        End Using
+    End Sub
+
 End Class

@@ -32,10 +32,10 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub BoldCheck_IsCheckedBeforeTheListExists_SoOnlyALaterChangeReachesIt()
+    Public Sub BoldCheck_IsChecked_AndTheHighlightIsBoldFromLoad()
         Run(Sub(form, list)
                 Assert.True(form.UltraCheckEditor_FontBold.Checked)
-                Assert.Equal(DefaultableBoolean.Default, list.AutoSuggestHighlightAppearance.FontData.Bold)
+                Assert.Equal(DefaultableBoolean.True, list.AutoSuggestHighlightAppearance.FontData.Bold)
                 form.UltraCheckEditor_FontBold.Checked = False
                 Assert.Equal(DefaultableBoolean.False, list.AutoSuggestHighlightAppearance.FontData.Bold)
             End Sub)

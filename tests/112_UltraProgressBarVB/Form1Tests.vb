@@ -137,4 +137,13 @@ Public Class Form1Tests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Issue230Load_TakesTheStepAndDelayFromTheirControls()
+        Run(Sub(form)
+                Assert.Equal(110 - CInt(form.numericUpDownSpeed.Value), form.timerAutoRun.Interval)
+                Assert.Equal(CInt(form.numericUpDownStep.Value), form.ultraProgressBarHorizontal.Step)
+                Assert.Equal(CInt(form.numericUpDownStep.Value), form.ultraProgressBarVertical.Step)
+            End Sub)
+    End Sub
+
 End Class

@@ -54,7 +54,7 @@ Public Class SampleFormTests
             Assert.Same(form.Service.DataPoints, form.Chart2.Series(0).DataSource)
             Assert.IsType(Of NumericYAxis)(form.Chart1.Axes(1))
             Assert.Equal("Y Axis Minimum: 900", Find(Of UltraLabel)(form, "lblRangeMin").Text)
-            Assert.Equal("Y Axis Interval: 10", Find(Of UltraLabel)(form, "lblYAxisInterval").Text)
+            Assert.Equal("Y Axis Interval: 55", Find(Of UltraLabel)(form, "lblYAxisInterval").Text)
         End Using
     End Sub
 

@@ -122,11 +122,11 @@ Public Class SampleFormTests
     End Sub
 
     <Fact>
-    Public Sub LargeTilesCombo_WithTextThatIsNoNumber_Throws()
+    Public Sub LargeTilesCombo_WithTextThatIsNoNumber_KeepsTheLimit()
         Run(Sub(form, panel)
                 Dim combo = Field(Of UltraComboEditor)(form, "cmbMultipleLargeTiles")
-                ' Clearing the choice leaves empty text, which Integer.Parse rejects.
-                Assert.Throws(Of FormatException)(Sub() combo.SelectedIndex = -1)
+                ' Clearing the choice leaves empty text, which is no number and is ignored.
+                combo.SelectedIndex = -1
                 Assert.Equal(4, panel.MaximumVisibleLargeTiles)
             End Sub)
     End Sub

@@ -65,7 +65,7 @@ Public Class SampleFormTests
                 Assert.False(ratio.Enabled)
                 Assert.Equal(100, ratio.MinValue)
                 Assert.Equal(100, ratio.MaxValue)
-                Assert.Equal("1", Find(Of UltraLabel)(form, "lblRatioValue").Text)
+                Assert.Equal(String.Format("{0:n}", 1.0), Find(Of UltraLabel)(form, "lblRatioValue").Text)
 
                 Find(Of UltraComboEditor)(form, "cboType").SelectedIndex = 0
                 Assert.True(ratio.Enabled)

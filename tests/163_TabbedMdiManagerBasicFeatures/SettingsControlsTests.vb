@@ -144,14 +144,14 @@ Public Class SettingsControlsTests
     End Sub
 
     <Fact>
-    Public Sub TabGroupSettings_CheckingTheSpacingBox_KeepsTheDefaultSpacing_AndDisablesTheSpinner()
+    Public Sub TabGroupSettings_CheckingTheSpacingBox_AppliesTheSpinnerSpacing_AndEnablesTheSpinner()
         Dim settings As New MdiTabGroupSettings()
         Dim control As New TabGroupSettingsControl()
         Host(control, Sub()
                           control.TabGroupSettings = settings
                           control.chkUseInterTabSpacing.Checked = True
-                          Assert.True(settings.InterTabSpacing.IsDefault)
-                          Assert.False(control.udInterTabSpacing.Enabled)
+                          Assert.False(settings.InterTabSpacing.IsDefault)
+                          Assert.True(control.udInterTabSpacing.Enabled)
                       End Sub)
     End Sub
 

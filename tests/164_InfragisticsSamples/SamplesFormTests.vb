@@ -88,6 +88,17 @@ Public Class SamplesFormTests
     End Sub
 
     <Fact>
+    Public Sub Issue230LeavingTheGroupManagerWithAllowAllUp_ChecksTheFirstOfEachBox()
+        Run(Sub(form)
+                Dim manager = Find(Of UltraCheckEditor)(form, "chkGroupManager")
+                manager.Checked = True
+                Find(Of UltraCheckEditor)(form, "chkAllowAllUp").Checked = True
+                manager.Checked = False
+                Assert.Equal("A1 B1 C1", CheckedNames(form))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub WithoutAllowAllUp_AClickKeepsTheButtonChecked()
         Run(Sub(form)
                 Find(Of UltraCheckEditor)(form, "chkGroupManager").Checked = True

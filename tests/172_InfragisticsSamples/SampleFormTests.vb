@@ -74,22 +74,22 @@ Public Class SampleFormTests
     End Sub
 
     <Fact>
-    Public Sub BudgetAggregation_IsTheMeanPerRecord()
+    Public Sub BudgetAggregation_IsTheMeanPerPlayer()
         Run(Sub(form, source)
                 Dim items = New Object() {New SportsData() With {.Budget = 100, .Players = 5}, New SportsData() With {.Budget = 300, .Players = 50}}
                 Dim e As New AggregateMeasureEventArgs(New MeasureDescriptor("Budget"), items)
                 Handle(form, "ds_AggregateMeasure", e)
                 Assert.True(e.Handled)
-                Assert.Equal(200.0, CDbl(e.Value))
+                Assert.Equal(400.0 / 55.0, CDbl(e.Value))
             End Sub)
     End Sub
 
     <Fact>
-    Public Sub BudgetAggregation_CountsItemsThatAreNoRecords_AndLeavesOtherMeasures()
+    Public Sub BudgetAggregation_IgnoresItemsThatAreNoRecords_AndLeavesOtherMeasures()
         Run(Sub(form, source)
-                Dim e As New AggregateMeasureEventArgs(New MeasureDescriptor("Budget"), New Object() {New SportsData() With {.Budget = 300}, "not a record"})
+                Dim e As New AggregateMeasureEventArgs(New MeasureDescriptor("Budget"), New Object() {New SportsData() With {.Budget = 300, .Players = 3}, "not a record"})
                 Handle(form, "ds_AggregateMeasure", e)
-                Assert.Equal(150.0, CDbl(e.Value))
+                Assert.Equal(100.0, CDbl(e.Value))
 
                 Dim other As New AggregateMeasureEventArgs(New MeasureDescriptor("Players"), New Object() {New SportsData()})
                 Handle(form, "ds_AggregateMeasure", other)

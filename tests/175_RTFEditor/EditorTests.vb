@@ -150,6 +150,30 @@ Public Class EditorTests
     End Sub
 
     <Fact>
+    Public Sub Issue230SpellingSuggestion_ReplacesTheWordAndKeepsTheFormatting()
+        Run(Sub(main, doc, board)
+                doc.RichTextBox1.Text = "a teh cat"
+                doc.RichTextBox1.Select(6, 3)
+                doc.RichTextBox1.SelectionFont = New Drawing.Font(doc.RichTextBox1.Font, Drawing.FontStyle.Bold)
+                GetType(frmRTFDocument).GetField("lastClickedSpellingError", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(doc, New Infragistics.Win.UltraWinSpellChecker.Error("teh", 2, 4, New String() {"the"}))
+                Raise(doc, "RTFUltraToolbarsManager_ToolClick", New ToolClickEventArgs(doc.RTFUltraToolbarsManager.Tools("Suggestions"), New ListToolItem("the", "the")))
+                Assert.Equal("a the cat", doc.RichTextBox1.Text)
+                doc.RichTextBox1.Select(6, 3)
+                Assert.True(doc.RichTextBox1.SelectionFont.Bold)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Issue230SaveThatFails_KeepsAskingForAFileName()
+        Run(Sub(main, doc, board)
+                doc.Text = "Document1"
+                Dim save = GetType(frmRTFDocument).GetMethod("Save", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Assert.ThrowsAny(Of Exception)(Sub() save.Invoke(doc, New Object() {IO.Path.Combine(IO.Path.GetTempPath(), "no_such_dir_230", "a.rtf")}))
+                Assert.False(doc.HasFileName)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SpellingMenu_WithoutAnErrorHidesTheDictionaryTools()
         Run(Sub(main, doc, board)
                 Dim tools = doc.RTFUltraToolbarsManager.Tools

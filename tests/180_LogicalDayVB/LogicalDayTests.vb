@@ -75,7 +75,7 @@ Public Class LogicalDayTests
                 form.mnuMonth.PerformClick()
                 Assert.True(form.ultraMonthViewSingle1.Visible)
                 Assert.False(form.ultraWeekView1.Visible)
-                Assert.Equal(ViewStyle.Office2003, form.ultraCalendarLook1.ViewStyle)
+                Assert.Equal(ViewStyle.VisualStudio2005, form.ultraCalendarLook1.ViewStyle)
                 form.mnuViewStyle_Standard.PerformClick()
                 Assert.True(form.mnuViewStyle_Standard.Checked)
                 Assert.False(form.mnuViewStyle_Office2003.Checked)

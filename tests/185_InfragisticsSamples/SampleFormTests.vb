@@ -101,4 +101,14 @@ Public Class SampleFormTests
         Assert.Throws(Of NullReferenceException)(Function() New LinkedListData().DateRange)
     End Sub
 
+    ' Issue 230: a view bound through INotifyCollectionChanged hears of an added point.
+    <Fact>
+    Public Sub Issue230EnumerableDataNotifiesThroughItsInterface()
+        Dim data As New EnumerableData()
+        Dim raised As Integer = 0
+        AddHandler DirectCast(data, System.Collections.Specialized.INotifyCollectionChanged).CollectionChanged, Sub(s, e) raised += 1
+        data.Add(New DataStockPoint())
+        Assert.Equal(1, raised)
+    End Sub
+
 End Class

@@ -215,4 +215,15 @@ Public Class GanttViewPrintDemoTests
         End Try
     End Sub
 
+    ' Issue 230: the appearance combo lists its three appearances once each.
+    <Fact>
+    Public Sub Issue230AppearanceComboListsEachAppearanceOnce()
+        Dim form = Shown()
+        Try
+            Assert.Equal(3, Part(Of UltraComboEditor)(form, "cmbLegendAppearances").Items.Count)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
 End Class

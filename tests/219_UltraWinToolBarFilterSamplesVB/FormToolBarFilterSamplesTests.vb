@@ -100,6 +100,17 @@ Public Class FormToolBarFilterSamplesTests
         Assert.Null(DrawSample.ToolBarsManager.DrawFilter)
     End Sub
 
+    ' Issue 230: a draw filter cleared by a draw tab switch shows its check box unchecked.
+    <Fact>
+    Public Sub Issue230DrawTabSwitchUnchecksTheClearedFilter()
+        WaitForInitialCue()
+        Part(Of CheckBox)(form, "checkBoxToolSeparatorDrawFilter").Checked = True
+        SelectTab("tabControlDraw", "drawLogo")
+        SelectTab("tabControlDraw", "drawBasic")
+        Assert.Null(DrawSample.ToolBarsManager.DrawFilter)
+        Assert.False(Part(Of CheckBox)(form, "checkBoxToolSeparatorDrawFilter").Checked)
+    End Sub
+
     <Fact>
     Public Sub CreationTab_ShowsItsText_AndTheWrapCheckBoxSetsTheWrapFilter()
         WaitForInitialCue()

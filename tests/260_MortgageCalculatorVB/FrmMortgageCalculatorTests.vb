@@ -159,4 +159,31 @@ Public Class FrmMortgageCalculatorTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Issue230ScheduleAfterPrincipalEdit_SaysToCalculateAgain()
+        Dim form As New frmMortgageCalculator()
+        Dim boxes As Integer = 0
+        Dim timer As New Timer() With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form).ToList()
+                                       boxes += 1
+                                       box.Close()
+                                   Next
+                               End Sub
+        Try
+            form.Show()
+            form.cmdCalculatePayment.PerformClick()
+            ' A larger loan typed in after the payment was calculated: the old payment is below the interest.
+            form.grdCalcPayment.Rows(0).Cells("Principal").Value = 1000000D
+            timer.Start()
+            form.cmdCalcPaymentSchedule.PerformClick()
+            Assert.Equal(1, boxes)
+            Assert.Equal(0, DirectCast(form.grdPaymentSchedule.DataSource, DataTable).Rows.Count)
+            Assert.False(form.cmdCalcPaymentSchedule.Enabled)
+        Finally
+            timer.Dispose()
+            form.Close()
+        End Try
+    End Sub
+
 End Class

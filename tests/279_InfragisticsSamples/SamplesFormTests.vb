@@ -33,7 +33,7 @@ Public Class SamplesFormTests
     <InlineData("SoldTotalUnits", "UnitsSold", 2)>
     <InlineData("Profit", "Transaction", 1)>
     <InlineData("City", "SaleLocation", 1)>
-    <InlineData("Year", "CarDetails", 0)>
+    <InlineData("Year", "CarDetails", 2)>
     Public Sub EachColumn_SitsInItsGroup(column As String, group As String, position As Integer)
         Run(Sub(form, grid)
                 Dim col = grid.DisplayLayout.Bands(0).Columns(column)

@@ -73,12 +73,12 @@ public class SampleFormTests : IDisposable
     }
 
     [Fact]
-    public void BudgetAggregation_IsTheMeanOverAllItems()
+    public void BudgetAggregation_IsTheMeanPerPlayer()
     {
-        var e = new AggregateMeasureEventArgs(new MeasureDescriptor("Budget"), new object[] { new SportsData { Budget = 100 }, new SportsData { Budget = 300 }, "not a record" });
+        var e = new AggregateMeasureEventArgs(new MeasureDescriptor("Budget"), new object[] { new SportsData { Budget = 100, Players = 1 }, new SportsData { Budget = 300, Players = 3 }, "not a record" });
         Handle("ds_AggregateMeasure", e);
         Assert.True(e.Handled);
-        Assert.Equal(400.0 / 3, (double)e.Value, 6);
+        Assert.Equal(100.0, (double)e.Value, 6);
 
         var other = new AggregateMeasureEventArgs(new MeasureDescriptor("Players"), new object[] { new SportsData() });
         Handle("ds_AggregateMeasure", other);
