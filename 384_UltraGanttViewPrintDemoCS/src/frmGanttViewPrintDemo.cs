@@ -200,10 +200,6 @@ namespace UltraGanttViewPrintDemo_CS
 			this.edPrintNoOfColumns.MinValue = 1;
 			this.edPrintNoOfColumns.MaxValue = 7;
 
-            this.cmbLegendAppearances.ValueList.ValueListItems.Add(rm.GetString("LegendAppearance"));
-			this.cmbLegendAppearances.ValueList.ValueListItems.Add(rm.GetString("DetailsAreaAppearance"));
-			this.cmbLegendAppearances.ValueList.ValueListItems.Add(rm.GetString("KeyAreaAppearance"));
-
 			// Setting Checked raises CheckedChanged, which turns on ExpandAllTasks for printing.
 			this.chkExpandTasksonPrint.Checked = true;
 		}
