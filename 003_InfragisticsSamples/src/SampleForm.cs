@@ -448,7 +448,6 @@ namespace Infragistics.Samples
         private void CreateLinearGauge()
         {
             this.ultraLinearGauge1.Margin = new Padding(30, 30, 0, 0);
-            this.ultraLinearGauge1.TransitionDuration = this.uTBTransitionDuration.Value * 1000;
             // Start-up values match preset 1: value 180, step 40, maximum 200.
             this.ultraLinearGauge1.Value = 180;
             this.ultraLinearGauge1.Interval = 40;

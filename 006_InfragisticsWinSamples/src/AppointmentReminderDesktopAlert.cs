@@ -411,14 +411,8 @@ namespace Infragistics.Win.Samples
             if ( ownedAppointment == null || ownedAppointment.Owner != this.scheduleOwner )
                 return;
             this.popupMenuTool.Tag = null;
-            // Holds whether the chosen action ends the reminder; find, mail and tasks set it to
-            // false.
-            bool popupWindowClosed = true;
-            if ( windowInfo != null )
-            {
-                Appointment appointment = windowInfo.Data as Appointment;
-                popupWindowClosed = this.ButtonClickHelper( buttonKey, appointment );
-            }
+            // Holds whether the chosen action ends the reminder; find, mail and tasks give false.
+            bool popupWindowClosed = this.ButtonClickHelper( buttonKey, ownedAppointment );
 
             // close only if needed
             if ( popupWindowClosed && this.desktopAlert.IsOpen( windowInfo ) )

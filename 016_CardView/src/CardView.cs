@@ -139,7 +139,7 @@ namespace CardView
             this.chkBand1.Checked = !this.chkBand0.Checked;
 
             int bandIndex = this.chkBand0.Checked ? 0 : 1;
-            this.ViewSelectedBand(bandIndex, true);
+            this.ViewSelectedBand(bandIndex);
         }
 
         private void chkBand1_CheckedChanged(object sender, EventArgs e)
@@ -150,7 +150,7 @@ namespace CardView
             // Band 1 when this box is checked, otherwise band 0, mirroring the rule in the
             // chkBand0 handler.
             int bandIndex = this.chkBand1.Checked ? 1 : 0;
-            this.ViewSelectedBand(bandIndex, true);
+            this.ViewSelectedBand(bandIndex);
         }
 
         #endregion //eventHandlers
@@ -248,7 +248,7 @@ namespace CardView
             this.ultraGrid1.DisplayLayout.Bands[0].CardSettings.CardScrollbars = CardScrollbars.None;
         }
 
-        public void ViewSelectedBand(int bandLevel, bool applyCardView)
+        public void ViewSelectedBand(int bandLevel)
         {
             // Card view is cleared on every band first so that at most one level shows as cards.
             // The new band's scrollbars then follow the check box, since the scrolling handler
@@ -257,7 +257,7 @@ namespace CardView
             {
                 band.CardView = false;
             }
-            this.ultraGrid1.DisplayLayout.Bands[bandLevel].CardView = applyCardView;
+            this.ultraGrid1.DisplayLayout.Bands[bandLevel].CardView = true;
             this.ultraGrid1.DisplayLayout.Bands[bandLevel].CardSettings.CardScrollbars = this.chkCardScrolling.Checked ? CardScrollbars.Automatic : CardScrollbars.None;
         }
 

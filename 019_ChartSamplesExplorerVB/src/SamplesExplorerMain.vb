@@ -154,9 +154,13 @@ Partial Public Class SamplesExplorerMain
                 explorerBarGroup.Key = DirectCast(productGroupNode, XmlElement).GetAttribute("id")
 
                 'Set product icon if available
-                If DirectCast(productGroupNode, XmlElement).GetAttribute("iconindex") <> "" AndAlso Int32.Parse(DirectCast(productGroupNode, XmlElement).GetAttribute("iconindex")) < Me.imageListExplorerBar.Images.Count AndAlso Not Me.imageListExplorerBar.Images(Int32.Parse(DirectCast(productGroupNode, XmlElement).GetAttribute("iconindex"))) Is Nothing Then
-                    explorerBarGroup.Settings.AppearancesLarge.HeaderAppearance.Image = Me.imageListExplorerBar.Images(Int32.Parse(DirectCast(productGroupNode, XmlElement).GetAttribute("iconindex")))
-                    explorerBarGroup.Settings.AppearancesLarge.SelectedHeaderAppearance.Image = Me.imageListExplorerBar.Images(Int32.Parse(DirectCast(productGroupNode, XmlElement).GetAttribute("iconindex")))
+                Dim iconIndexText As String = DirectCast(productGroupNode, XmlElement).GetAttribute("iconindex")
+                If iconIndexText <> "" Then
+                    Dim iconIndex As Integer = Int32.Parse(iconIndexText)
+                    If iconIndex < Me.imageListExplorerBar.Images.Count AndAlso Not Me.imageListExplorerBar.Images(iconIndex) Is Nothing Then
+                        explorerBarGroup.Settings.AppearancesLarge.HeaderAppearance.Image = Me.imageListExplorerBar.Images(iconIndex)
+                        explorerBarGroup.Settings.AppearancesLarge.SelectedHeaderAppearance.Image = Me.imageListExplorerBar.Images(iconIndex)
+                    End If
                 End If
 
                 ' The ControlContainer style is what lets the group show the container assigned

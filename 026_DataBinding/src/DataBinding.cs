@@ -45,8 +45,6 @@ namespace DataBinding
       InitializeComponent();
 
       // Set event handlers
-      this.Load -= new System.EventHandler(this.Form1Load);
-      this.Load += new System.EventHandler(this.Form1Load);
       this.AppointmentGrid.InitializeLayout += new InitializeLayoutEventHandler(this.AppointmentGrid_InitializeLayout);
       this.AppointmentGrid.AfterRowActivate += new EventHandler(this.AppointmentGrid_AfterRowActivate);
       this.OwnersGrid.InitializeLayout += new InitializeLayoutEventHandler(this.OwnersGrid_InitializeLayout);

@@ -42,7 +42,6 @@ Public Class frmMain
 
                 Using stream = sfd.OpenFile
                     currentWorkbook.Save(stream)
-                    stream.Close()
                 End Using
                 Try
                     Diagnostics.Process.Start(sfd.FileName)

@@ -7,7 +7,6 @@ namespace File_Editor_CS {
     public class frmWhiteBoard : System.Windows.Forms.Form {
         public bool HasFileName;
         private System.Drawing.Bitmap ImageBuffer;
-        private System.Drawing.Graphics g;
         private System.Drawing.Size OriginalSize;
 
         /// <summary>
@@ -318,10 +317,8 @@ namespace File_Editor_CS {
                 SetImage(ClipImage);
                 break;
             case "Clear":
-                if (g != null)
-                    g.Dispose();
-                g = System.Drawing.Graphics.FromImage(ImageBuffer);
-                g.Clear(Color.White);
+                using (System.Drawing.Graphics g = System.Drawing.Graphics.FromImage(ImageBuffer))
+                    g.Clear(Color.White);
                 // Refresh repaints the whole board after clearing it to white.
                 PictureBox1.Refresh();
                 break;
@@ -375,29 +372,27 @@ namespace File_Editor_CS {
             Infragistics.Win.UltraWinToolbars.PopupColorPickerTool ctl = null;
 
             try {
-                if (StartingPoint.X != -1 & StartingPoint.Y != -1) {
-                    if (g != null)
-                        g.Dispose();
-                    g = System.Drawing.Graphics.FromImage(ImageBuffer);
-                } else {
+                if (StartingPoint.X == -1 | StartingPoint.Y == -1) {
                     return;
                 }
-                if (e.Button == System.Windows.Forms.MouseButtons.Left) {
-                    ctl = ((Infragistics.Win.UltraWinToolbars.PopupColorPickerTool)WhiteBoardUltraToolbarsManager.Tools["ForeColor"]);
-                } else if (e.Button == System.Windows.Forms.MouseButtons.Right) {
-                    ctl = (Infragistics.Win.UltraWinToolbars.PopupColorPickerTool)WhiteBoardUltraToolbarsManager.Tools["Secondary Color"];
-                } else {
-                    return;
+                using (System.Drawing.Graphics g = System.Drawing.Graphics.FromImage(ImageBuffer)) {
+                    if (e.Button == System.Windows.Forms.MouseButtons.Left) {
+                        ctl = ((Infragistics.Win.UltraWinToolbars.PopupColorPickerTool)WhiteBoardUltraToolbarsManager.Tools["ForeColor"]);
+                    } else if (e.Button == System.Windows.Forms.MouseButtons.Right) {
+                        ctl = (Infragistics.Win.UltraWinToolbars.PopupColorPickerTool)WhiteBoardUltraToolbarsManager.Tools["Secondary Color"];
+                    } else {
+                        return;
+                    }
+                    // The tag starts as the string "1" from the designer, and becomes an int once a
+                    // thickness is picked from the list, so both forms must be read. For example, "1"
+                    // gives a 1-pixel pen, and picking the third item stores 3.
+                    if (WhiteBoardUltraToolbarsManager.Tools["Line Thickness"].SharedProps.Tag is string) {
+                        LinePen = new Pen(ctl.SelectedColor, float.Parse((string)WhiteBoardUltraToolbarsManager.Tools["Line Thickness"].SharedProps.Tag));
+                    } else {
+                        LinePen = new Pen(ctl.SelectedColor, (int)WhiteBoardUltraToolbarsManager.Tools["Line Thickness"].SharedProps.Tag);
+                    }
+                    g.DrawLine(LinePen, StartingPoint.X, StartingPoint.Y, e.X, e.Y);
                 }
-                // The tag starts as the string "1" from the designer, and becomes an int once a
-                // thickness is picked from the list, so both forms must be read. For example, "1"
-                // gives a 1-pixel pen, and picking the third item stores 3.
-                if (WhiteBoardUltraToolbarsManager.Tools["Line Thickness"].SharedProps.Tag is string) {
-                    LinePen = new Pen(ctl.SelectedColor, float.Parse((string)WhiteBoardUltraToolbarsManager.Tools["Line Thickness"].SharedProps.Tag));
-                } else {
-                    LinePen = new Pen(ctl.SelectedColor, (int)WhiteBoardUltraToolbarsManager.Tools["Line Thickness"].SharedProps.Tag);
-                }
-                g.DrawLine(LinePen, StartingPoint.X, StartingPoint.Y, e.X, e.Y);
                 LinePen.Dispose();
                 Left = System.Math.Min(StartingPoint.X, e.X);
                 Right = System.Math.Max(StartingPoint.X, e.X);
@@ -432,7 +427,6 @@ namespace File_Editor_CS {
         }
 
         private void PictureBox1_Resize(object sender, System.EventArgs e) {
-            System.Drawing.Bitmap TemporaryBuffer = null;
             System.Drawing.Bitmap OldBuffer = ImageBuffer;
             // A minimized or collapsed picture box has zero size, and a bitmap cannot be created
             // with a zero dimension.
@@ -443,19 +437,14 @@ namespace File_Editor_CS {
             if (ClientSize.Width <= OriginalSize.Width & ClientSize.Height <= OriginalSize.Height)
                 return;
             OriginalSize = ClientSize;
-            if (!(ImageBuffer == null)) {
-                // The old content is copied before the buffer is replaced. It is then redrawn at
-                // its own size in the top-left corner of the new white buffer.
-                TemporaryBuffer = (System.Drawing.Bitmap)ImageBuffer.Clone();
-            }
-            ImageBuffer = new System.Drawing.Bitmap(System.Math.Max(PictureBox1.Width, TemporaryBuffer == null ? 0 : TemporaryBuffer.Width), System.Math.Max(PictureBox1.Height, TemporaryBuffer == null ? 0 : TemporaryBuffer.Height));
-            if (g != null)
-                g.Dispose();
-            g = System.Drawing.Graphics.FromImage(ImageBuffer);
-            g.Clear(System.Drawing.Color.White);
-            if (!(TemporaryBuffer == null)) {
-                g.DrawImage(TemporaryBuffer, new System.Drawing.Rectangle(0, 0, TemporaryBuffer.Width, TemporaryBuffer.Height));
-                TemporaryBuffer.Dispose();
+            // The old buffer is kept until the new one is shown. Its content is redrawn at its own
+            // size in the top-left corner of the new white buffer.
+            ImageBuffer = new System.Drawing.Bitmap(System.Math.Max(PictureBox1.Width, OldBuffer == null ? 0 : OldBuffer.Width), System.Math.Max(PictureBox1.Height, OldBuffer == null ? 0 : OldBuffer.Height));
+            using (System.Drawing.Graphics g = System.Drawing.Graphics.FromImage(ImageBuffer)) {
+                g.Clear(System.Drawing.Color.White);
+                if (!(OldBuffer == null)) {
+                    g.DrawImage(OldBuffer, new System.Drawing.Rectangle(0, 0, OldBuffer.Width, OldBuffer.Height));
+                }
             }
             PictureBox1.Image = ImageBuffer;
             if (OldBuffer != null)

@@ -358,42 +358,38 @@ Public Class Form1
     Private Sub AppearanceTree_AfterCheck(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinTree.NodeEventArgs) _
         Handles AppearanceTree.AfterCheck
 
-        ' The Nodes Collection and Single Node cases read ActiveNode, and the block is skipped
-        ' for them while no display node is active.
-        If Not Me.DisplayTree.ActiveNode Is Nothing OrElse _
-            (e.TreeNode.Parent.Parent.Key <> "Nodes Collection" AndAlso e.TreeNode.Parent.Parent.Key <> "Single Node") Then
+        Dim overrideToModify As Infragistics.Win.UltraWinTree.Override
 
-            Dim overrideToModify As Infragistics.Win.UltraWinTree.Override
+        ' A hot tracking checkbox sits two levels below its keyed group: checkbox, Overrides,
+        ' then the group.
+        Select Case e.TreeNode.Parent.Parent.Key
+            Case "Control"
+                overrideToModify = Me.DisplayTree.Override
+            Case "NodeLevel 0"
+                overrideToModify = Me.DisplayTree.NodeLevelOverrides(0)
+            Case "NodeLevel 1"
+                overrideToModify = Me.DisplayTree.NodeLevelOverrides(1)
+            Case "NodeLevel 2"
+                overrideToModify = Me.DisplayTree.NodeLevelOverrides(2)
+            Case "Nodes Collection"
+                ' These two read ActiveNode, and nothing changes while no display node is active.
+                If Me.DisplayTree.ActiveNode Is Nothing Then Return
+                overrideToModify = Me.DisplayTree.ActiveNode.ParentNodesCollection.Override
+            Case "Single Node"
+                If Me.DisplayTree.ActiveNode Is Nothing Then Return
+                overrideToModify = Me.DisplayTree.ActiveNode.Override
+        End Select
 
-            ' A hot tracking checkbox sits two levels below its keyed group: checkbox, Overrides,
-            ' then the group.
-            Select Case e.TreeNode.Parent.Parent.Key
-                Case "Control"
-                    overrideToModify = Me.DisplayTree.Override
-                Case "NodeLevel 0"
-                    overrideToModify = Me.DisplayTree.NodeLevelOverrides(0)
-                Case "NodeLevel 1"
-                    overrideToModify = Me.DisplayTree.NodeLevelOverrides(1)
-                Case "NodeLevel 2"
-                    overrideToModify = Me.DisplayTree.NodeLevelOverrides(2)
-                Case "Nodes Collection"
-                    overrideToModify = Me.DisplayTree.ActiveNode.ParentNodesCollection.Override
-                Case "Single Node"
-                    overrideToModify = Me.DisplayTree.ActiveNode.Override
-            End Select
-
-            ' Indeterminate maps to DefaultableBoolean.Default, so the override falls back to the
-            ' setting it inherits instead of forcing a value.
-            Select Case e.TreeNode.CheckedState
-                Case CheckState.Checked
-                    overrideToModify.HotTracking = DefaultableBoolean.True
-                Case CheckState.Indeterminate
-                    overrideToModify.HotTracking = DefaultableBoolean.Default
-                Case CheckState.Unchecked
-                    overrideToModify.HotTracking = DefaultableBoolean.False
-            End Select
-
-        End If
+        ' Indeterminate maps to DefaultableBoolean.Default, so the override falls back to the
+        ' setting it inherits instead of forcing a value.
+        Select Case e.TreeNode.CheckedState
+            Case CheckState.Checked
+                overrideToModify.HotTracking = DefaultableBoolean.True
+            Case CheckState.Indeterminate
+                overrideToModify.HotTracking = DefaultableBoolean.Default
+            Case CheckState.Unchecked
+                overrideToModify.HotTracking = DefaultableBoolean.False
+        End Select
 
     End Sub
 

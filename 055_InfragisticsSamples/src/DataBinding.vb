@@ -27,9 +27,6 @@ Public Class DataBinding
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
-        RemoveHandler Me.Load, AddressOf Me.Form1Load
-        AddHandler Me.Load, AddressOf Me.Form1Load
-
         AddHandler Me.AppointmentGrid.InitializeLayout, AddressOf Me.AppointmentGrid_InitializeLayout
         AddHandler Me.AppointmentGrid.AfterRowActivate, AddressOf Me.AppointmentGrid_AfterRowActivate
 

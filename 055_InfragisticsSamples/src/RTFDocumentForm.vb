@@ -156,11 +156,10 @@ Public Class RTFDocumentForm
                 Me.UltraSpellChecker1.IgnoreAll(Me.lastClickedSpellingError.CheckedWord)
             Case "Suggestions"
                 Dim suggestion As String = e.ListToolItem.Text
-                Dim rtbText As String = Me.richTextBox1.Text
 
                 ' EndIndex is treated as inclusive. For "teh cat" with StartIndex 0 and EndIndex
-                ' 2, this gives "" + "the" + " cat". Only the misspelled range is replaced, so the
-                ' formatting of the rest of the box is kept.
+                ' 2, the three characters "teh" are replaced, giving "the cat". Only the misspelled
+                ' range is replaced, so the formatting of the rest of the box is kept.
                 Me.richTextBox1.Select(lastClickedSpellingError.StartIndex, _
                     lastClickedSpellingError.EndIndex + 1 - lastClickedSpellingError.StartIndex)
                 Me.richTextBox1.SelectedText = suggestion

@@ -198,11 +198,8 @@ Public Partial Class WhiteBoardForm
 		' OriginalSize holds the largest client size seen so far, which the check above compares
 		' against.
 		Me.OriginalSize = New Size(Math.Max(Me.OriginalSize.Width, Me.ClientSize.Width), Math.Max(Me.OriginalSize.Height, Me.ClientSize.Height))
-		Dim temp As Bitmap = Nothing
-		If Me.ImageBuffer IsNot Nothing Then
-			'Save the exist contents for later use before loosing them.
-			temp = CType(Me.ImageBuffer.Clone(), Bitmap)
-		End If
+		'Keep the existing contents for later use before replacing them.
+		Dim temp As Bitmap = Me.ImageBuffer
 		'Replace the existing ImageBuffer by a new substitute.
 		Me.ImageBuffer = New Bitmap(Math.Max(Me.pictureBox1.Width, If(temp Is Nothing, 0, temp.Width)), Math.Max(Me.pictureBox1.Height, If(temp Is Nothing, 0, temp.Height)))
 
@@ -213,7 +210,6 @@ Public Partial Class WhiteBoardForm
 		If temp IsNot Nothing Then
 			'The new image buffer is at least as large as the previous image in both directions.
 			Me.g.DrawImage(temp, New Rectangle(0, 0, temp.Width, temp.Height))
-			temp.Dispose()
 		End If
 
 		Me.pictureBox1.Image = Me.ImageBuffer

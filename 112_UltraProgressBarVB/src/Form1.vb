@@ -304,9 +304,8 @@ Public Class Form1
         Dim manager As GetStyleLibrary = New GetStyleLibrary()
         StyleManager.Load(manager.GetIsl())
 
-        ultraProgressBarHorizontal.Step = Convert.ToInt32(numericUpDownStep.Value)
-        ultraProgressBarVertical.Step = ultraProgressBarHorizontal.Step
-        timerAutoRun.Interval = 110 - Convert.ToInt32(numericUpDownSpeed.Value)
+        numericUpDownStep_ValueChanged(numericUpDownStep, EventArgs.Empty)
+        numericUpDownSpeed_ValueChanged(numericUpDownSpeed, EventArgs.Empty)
 
         'Initialize the Combo Box with Progress Bar Styles
         InitializeCombo(comboBoxStyle, Infragistics.Win.UltraWinProgressBar.ProgressBarStyle.Default)

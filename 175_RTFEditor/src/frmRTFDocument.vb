@@ -96,8 +96,6 @@ Public Class frmRTFDocument
 
             Case "Suggestions"
                 Dim replacement As String = e.ListToolItem.Text
-                Dim document As String = RichTextBox1.Text
-
 
                 ' EndIndex is taken as inclusive, hence the +1. For "a teh cat" with StartIndex 2
                 ' and EndIndex 4, "a " and " cat" are kept around the replacement.

@@ -136,22 +136,16 @@ Public Class frmWhiteBoard
         Else
             OldClientSize = ClientSize
 
-            Dim tmpBitmap As Bitmap
-            If ImageBuffer IsNot Nothing Then
-                ' The old drawing is copied first because ImageBuffer is replaced next. The copy
-                ' is then drawn at the top-left of the new white buffer.
-                tmpBitmap = ImageBuffer.Clone()
-            End If
-
+            ' The old buffer is kept while ImageBuffer is replaced. Its drawing is then drawn at
+            ' the top-left of the new white buffer.
             Dim tmpOldBuffer As Bitmap = ImageBuffer
             ImageBuffer = New Bitmap(PictureBox1.Width, PictureBox1.Height)
             If g IsNot Nothing Then g.Dispose()
             g = Graphics.FromImage(ImageBuffer)
             g.Clear(Color.White)
 
-            If tmpBitmap IsNot Nothing Then
-                g.DrawImage(tmpBitmap, New Rectangle(0, 0, tmpBitmap.Width, tmpBitmap.Height))
-                tmpBitmap.Dispose()
+            If tmpOldBuffer IsNot Nothing Then
+                g.DrawImage(tmpOldBuffer, New Rectangle(0, 0, tmpOldBuffer.Width, tmpOldBuffer.Height))
             End If
 
             PictureBox1.Image = ImageBuffer

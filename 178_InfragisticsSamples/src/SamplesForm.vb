@@ -40,8 +40,8 @@ Partial Public Class SamplesForm
         ' The chart is created before the combos are filled so their SelectionChanged handlers
         ' find it; otherwise the Nothing guard skips the update.
         PieChart = CreatePieChart()
-        PieChart.LabelExtent = CDbl(utbLabelExtent.Value)
-        PieChart.LeaderLineMargin = CDbl(utbLeaderLineMargin.Value)
+        utbLabelExtent_ValueChanged(utbLabelExtent, EventArgs.Empty)
+        utbLeaderLineMargin_ValueChanged(utbLeaderLineMargin, EventArgs.Empty)
         cboLabelsPosition.DataSource = [Enum].GetValues(GetType(LabelsPosition))
         ' OutsideEnd is the only position that shows the leader-line controls.
         cboLabelsPosition.Value = LabelsPosition.OutsideEnd

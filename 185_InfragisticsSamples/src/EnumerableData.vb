@@ -16,7 +16,7 @@ Public Class EnumerableData
 	''' </summary>
 	Private ReadOnly _items As New ObservableCollection(Of DataStockPoint)
 
-	Public Event CollectionChanged As NotifyCollectionChangedEventHandler
+	Public Event CollectionChanged As NotifyCollectionChangedEventHandler Implements INotifyCollectionChanged.CollectionChanged
 
 	Public ReadOnly Property DateRange() As String
 		Get
@@ -37,7 +37,6 @@ Public Class EnumerableData
 	''' </summary>
 	Public Sub OnItemsCollectionChanged(sender As Object, e As NotifyCollectionChangedEventArgs)
 		RaiseEvent CollectionChanged(sender, e)
-		RaiseEvent CollectionChanged1(sender, e)
 	End Sub
 
 	Public Sub Add(ByVal item As DataStockPoint)
@@ -59,7 +58,5 @@ Public Class EnumerableData
 	Private Function IEnumerable_GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
 		Return _items.GetEnumerator()
 	End Function
-
-	Private Event CollectionChanged1 As NotifyCollectionChangedEventHandler Implements INotifyCollectionChanged.CollectionChanged
 
 End Class

@@ -183,15 +183,9 @@ Public Class frmGanttViewPrintDemo
         Me.edPrintNoOfColumns.MinValue = 1
         Me.edPrintNoOfColumns.MaxValue = 7
 
-        ' The designer already fills this combo; the items are added here only when it is empty.
-        If Me.cmbLegendAppearances.Items.Count = 0 Then
-            Me.cmbLegendAppearances.ValueList.ValueListItems.Add(rm.GetString("LegendAppearance"))
-            Me.cmbLegendAppearances.ValueList.ValueListItems.Add(rm.GetString("DetailsAreaAppearance"))
-            Me.cmbLegendAppearances.ValueList.ValueListItems.Add(rm.GetString("KeyAreaAppearance"))
-        End If
-
-        ' Index 0 is valid here because the items exist by now; selecting it raises
-        ' ValueChanged, which loads the legend appearance into the property grid.
+        ' Index 0 is valid here because the designer has already filled this combo's items;
+        ' selecting it raises ValueChanged, which loads the legend appearance into the property
+        ' grid.
         Me.cmbLegendAppearances.SelectedIndex = 0
 
         ' Setting Checked raises CheckedChanged, so the print document starts with all tasks

@@ -131,8 +131,6 @@ Public Class frmMain
                 Using workbookStream As Stream = saveDialog.OpenFile()
 
                     workbook.Save(workbookStream)
-
-                    workbookStream.Close()
                 End Using
             Catch exc As IOException
                 MessageBox.Show(exc.Message)

@@ -239,7 +239,11 @@ Public Partial Class frmRibbonCustomize
         Me.InitializeQuickAccessToolbar()
         Me.InitializeApplicationMenu()
 
-        ' Each of these assignments fires its CheckedChanged handler, which pushes the setting
+        ' The dialog handler reads the custom-tab and tab-orientation boxes each time the dialog
+        ' opens.
+        AddHandler ultraRibbonCustomizationProvider1.BeforeCustomizationDialogDisplayed, AddressOf ultraRibbonCustomizationProvider1_BeforeCustomizationDialogDisplayed
+
+        ' Each of the other assignments fires its CheckedChanged handler, which pushes the setting
         ' onto the provider. The tab-orientation box is left unchecked, so that option starts off.
         chkSetRibbonCustomizationProvider.Checked = True
         chkAddCustomTab.Checked = True
@@ -273,16 +277,6 @@ Public Partial Class frmRibbonCustomize
         End If
     End Sub
 
-
-    Private Sub chkAddCustomTab_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAddCustomTab.CheckedChanged
-        RemoveHandler ultraRibbonCustomizationProvider1.BeforeCustomizationDialogDisplayed, AddressOf ultraRibbonCustomizationProvider1_BeforeCustomizationDialogDisplayed
-        AddHandler ultraRibbonCustomizationProvider1.BeforeCustomizationDialogDisplayed, AddressOf ultraRibbonCustomizationProvider1_BeforeCustomizationDialogDisplayed
-    End Sub
-
-    Private Sub chkTabOrientation_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTabOrientation.CheckedChanged
-        RemoveHandler ultraRibbonCustomizationProvider1.BeforeCustomizationDialogDisplayed, AddressOf ultraRibbonCustomizationProvider1_BeforeCustomizationDialogDisplayed
-        AddHandler ultraRibbonCustomizationProvider1.BeforeCustomizationDialogDisplayed, AddressOf ultraRibbonCustomizationProvider1_BeforeCustomizationDialogDisplayed
-    End Sub
 
     Private Sub chkAppMenuCommands_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAppMenuCommands.CheckedChanged
         If chkAppMenuCommands.Checked Then

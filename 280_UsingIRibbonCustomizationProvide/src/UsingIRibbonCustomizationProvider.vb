@@ -67,12 +67,9 @@ Public Class UsingIRibbonCustomizationProvider
 
             ' Add the Customization control on the client area of ultraPanel
             ' where the end-user will customize the UltraToolbarsManager.Ribbon
-            For i As Integer = Me.ultraPanel2.ClientArea.Controls.Count - 1 To 0 Step -1
-                Me.ultraPanel2.ClientArea.Controls(i).Dispose()
-            Next
-            Me.ultraPanel2.ClientArea.Controls.Clear()
             ' Clearing first keeps a single customization control in the panel when the dialog is
             ' shown more than once.
+            DisposePanelControls()
             Me.ultraPanel2.ClientArea.Controls.Add(rbCustoControl)
 
             ' Enable the "Stock Items" set of UItem Ribbon Customization
@@ -93,10 +90,7 @@ Public Class UsingIRibbonCustomizationProvider
 
             ' Add the Customization control on the client area of ultraPanel
             ' where the end-user will customize the UltraToolbarsManager.QAT
-            For i As Integer = Me.ultraPanel2.ClientArea.Controls.Count - 1 To 0 Step -1
-                Me.ultraPanel2.ClientArea.Controls(i).Dispose()
-            Next
-            Me.ultraPanel2.ClientArea.Controls.Clear()
+            DisposePanelControls()
             Me.ultraPanel2.ClientArea.Controls.Add(qatCustControl)
 
             ' Enable the "Stock Items" set of UItem Ribbon Customization
@@ -114,6 +108,16 @@ Public Class UsingIRibbonCustomizationProvider
         ' this return value.
         Return Me.ShowDialog()
     End Function
+
+    ''' <summary>
+    ''' Disposes the controls in the panel's client area; disposing a control also removes it from
+    ''' the panel.
+    ''' </summary>
+    Private Sub DisposePanelControls()
+        For i As Integer = Me.ultraPanel2.ClientArea.Controls.Count - 1 To 0 Step -1
+            Me.ultraPanel2.ClientArea.Controls(i).Dispose()
+        Next
+    End Sub
 
     Private Sub ultraOptionSet1_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
         Dim op As UltraOptionSet = CType(sender, UltraOptionSet)

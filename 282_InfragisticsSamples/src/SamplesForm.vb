@@ -77,7 +77,6 @@ Public Partial Class SamplesForm
                 For i As Integer = Me.pnlLegend.Controls.Count - 1 To 0 Step -1
                     Me.pnlLegend.Controls(i).Dispose()
                 Next
-                Me.PanelCenter.ClientArea.Controls.Clear()
             End If
 
             ' The DataValue keys added in InitializeForm must match the Case labels in

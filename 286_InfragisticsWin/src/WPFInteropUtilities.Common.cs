@@ -43,11 +43,11 @@ namespace Infragistics.Win
         #endregion
 
         /// <summary>
-        /// Set once a scan has found all four assemblies, or when a scan fails with a
-        /// SecurityException. Until then each call scans again, so assemblies loaded later are
-        /// picked up.
+        /// Set at the start of each scan, so the scan runs once. OnAssemblyLoad clears it when one
+        /// of the four assemblies loads later, so the next call scans again and picks it up.
         /// </summary>
         private static bool assembliesResolved = false;
+        private static bool assemblyLoadHooked = false;
         private static Assembly assemblyPresentationCore;
         private static Assembly assemblyPresentationFramework;
         private static Assembly assemblyWindowsBase;
@@ -104,8 +104,8 @@ namespace Infragistics.Win
         {
             get
             {
-                // A failed type lookup is repeated on each access, and so is the assembly scan
-                // behind it until all four assemblies have been found.
+                // A failed type lookup is repeated on each access; the assembly scan behind it
+                // runs again only after one of the four assemblies has loaded.
                 if (WPFInteropUtilities.typeApplication == null)
                 {
                     Assembly asm = WPFInteropUtilities.AssemblyPresentationFramework;
@@ -219,8 +219,16 @@ namespace Infragistics.Win
             if (assembliesResolved)
                 return;
 
+            WPFInteropUtilities.assembliesResolved = true;
+
             try
             {
+                if (!WPFInteropUtilities.assemblyLoadHooked)
+                {
+                    AppDomain.CurrentDomain.AssemblyLoad += OnAssemblyLoad;
+                    WPFInteropUtilities.assemblyLoadHooked = true;
+                }
+
                 if (Utilities.CanAssert)
                     new ReflectionPermission(ReflectionPermissionFlag.MemberAccess).Assert();
 
@@ -253,19 +261,36 @@ namespace Infragistics.Win
 
 
                 }
-
-                WPFInteropUtilities.assembliesResolved =
-                    null != WPFInteropUtilities.assemblyPresentationCore &&
-                    null != WPFInteropUtilities.assemblyPresentationFramework &&
-                    null != WPFInteropUtilities.assemblyWindowsBase &&
-                    null != WPFInteropUtilities.assemblyWindowsFormsIntegration;
             }
             catch ( SecurityException )
             {
                 // A SecurityException during the scan does not cause another attempt.
-                WPFInteropUtilities.assembliesResolved = true;
+                AppDomain.CurrentDomain.AssemblyLoad -= OnAssemblyLoad;
             }
 
+        }
+
+        private static void OnAssemblyLoad(object sender, AssemblyLoadEventArgs args)
+        {
+            Assembly assembly = args.LoadedAssembly;
+
+            // A dynamic assembly is not asked for its module while it is being built (on Mono that
+            // would add one), so it always causes another scan, which looks at it as before.
+            if (assembly.IsDynamic)
+            {
+                WPFInteropUtilities.assembliesResolved = false;
+                return;
+            }
+
+            switch ( assembly.ManifestModule.Name )
+            {
+                case PRESENTATIONCORE:
+                case PRESENTATIONFRAMEWORK:
+                case WINDOWSBASE:
+                case WINDOWSFORMSINTEGRATION:
+                    WPFInteropUtilities.assembliesResolved = false;
+                    break;
+            }
         }
 
         /// <summary>

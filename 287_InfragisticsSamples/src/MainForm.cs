@@ -531,16 +531,10 @@ namespace Infragistics.Samples
 		{   
 			Form form = e.Tab.Form;
 
-			if (form is RTFDocumentForm)
-			{
-				RTFDocumentForm documentForm = form as RTFDocumentForm;
-			}
-			else if ((form as WhiteBoardForm).FullFileName == null)
-			{
-				return;
-			}
-
-			e.Tab.PersistedInfo = (form is RTFDocumentForm) ? (form as RTFDocumentForm).fullFileName : (form as WhiteBoardForm).FullFileName;
+			if (form is RTFDocumentForm documentForm)
+				e.Tab.PersistedInfo = documentForm.fullFileName;
+			else if ((form as WhiteBoardForm).FullFileName != null)
+				e.Tab.PersistedInfo = (form as WhiteBoardForm).FullFileName;
 		}
 
 		private void InitializeTabbedMdiState()

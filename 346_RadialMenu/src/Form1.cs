@@ -118,12 +118,20 @@ namespace RadialMenu
 
 			// The expanded menu shows CenterIcon_01 and the collapsed menu shows the text icon. A
 			// new Bitmap is built on each click.
-			_centerIcon01.Position = 0;
-			_centerIconText.Position = 0;
 			if (e.Action == CenterButtonClickAction.MenuExpanded)
 				ultraRadialMenu1.CenterTool.ToolSettings.CenterButtonAppearance.Image = ultraRadialMenu1.Expanded ?
-																								 new Bitmap(Image.FromStream(_centerIcon01)) :
-																								 new Bitmap(Image.FromStream(_centerIconText));
+																								 BitmapFromStart(_centerIcon01) :
+																								 BitmapFromStart(_centerIconText);
+		}
+
+		/// <summary>
+		/// Rewinds the kept stream, since an earlier read left it at its end, and builds a new
+		/// Bitmap from it.
+		/// </summary>
+		private static Bitmap BitmapFromStart(Stream stream)
+		{
+			stream.Position = 0;
+			return new Bitmap(Image.FromStream(stream));
 		}
 
 		void UltraRadialMenu1ToolClick(object sender, RadialMenuToolClickEventArgs e)
@@ -274,8 +282,7 @@ namespace RadialMenu
 			if (_centerIconText == null)
 				return;
 
-			_centerIconText.Position = 0;
-			ultraRadialMenu1.CenterTool.ToolSettings.CenterButtonAppearance.Image = new Bitmap(Image.FromStream(_centerIconText));
+			ultraRadialMenu1.CenterTool.ToolSettings.CenterButtonAppearance.Image = BitmapFromStart(_centerIconText);
 			string settingsFilePath =
 				Path.Combine(Path.GetDirectoryName(Application.ExecutablePath), "RadialMenuInitalSettings.xml");
 			ultraRadialMenu1.LoadFromXml(settingsFilePath);
@@ -770,8 +777,7 @@ namespace RadialMenu
 
 			// Expanding the menu here also resets the center image to the text icon.
 			ultraRadialMenu1.Expanded = true;
-			_centerIconText.Position = 0;
-			ultraRadialMenu1.CenterTool.ToolSettings.CenterButtonAppearance.Image = new Bitmap(Image.FromStream(_centerIconText));
+			ultraRadialMenu1.CenterTool.ToolSettings.CenterButtonAppearance.Image = BitmapFromStart(_centerIconText);
 
 			CurrentFontState();
 

@@ -520,8 +520,6 @@ namespace SamplesBrowser
             }
 
             this.samples = new List<SampleInfo>(sampleByName.Values);
-            // The code index is built right away, so it reflects the freshly scanned list.
-            this.BuildCodeSearchIndices();
         }
 
         #endregion // BuildSamplesList
@@ -598,10 +596,9 @@ namespace SamplesBrowser
             {
                 this.BuildSamplesList();
             }
-            else if (this.samples != null)
-            {
+
+            if (this.samples != null)
                 this.BuildCodeSearchIndices();
-            }
         }
 
         #endregion // OnAfterCreateNew

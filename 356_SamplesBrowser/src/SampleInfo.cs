@@ -480,10 +480,6 @@ namespace SamplesBrowser
             // Entries are trimmed before duplicates are removed, so "A, A" yields one entry.
             var hashedControls = new HashSet<string>(catagoriesResourceString.Split(SPLIT_CHARS, StringSplitOptions.RemoveEmptyEntries).Select(s => s.Trim()));
             var list = new List<string>( hashedControls );
-            for (int i = 0; i < list.Count; i++)
-            {
-                list[i] = list[i].Trim();
-            }
             return list;
         }
 

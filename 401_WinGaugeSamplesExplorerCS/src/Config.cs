@@ -156,7 +156,6 @@ namespace WinGaugeSamplesExplorerCS
                             return null;
 
                         path = basePath + @"Legacy\Data\";
-                        key.Close();
                     }
                 }
                 catch { }
@@ -173,7 +172,6 @@ namespace WinGaugeSamplesExplorerCS
                             return null;
 
                         path = basePath + @"Legacy\Data\";
-                        key.Close();
                     }
                 }
                 catch { }

@@ -276,14 +276,20 @@ namespace XamSyntaxEditorStudio_WinForms
 
             if (obj.ShowDialog().Value)
             {
-                this._currentFilenameShort = obj.SafeFileName;
-                this._currentFilenameLong = obj.FileName;
-                this._currentFileInfo = new FileInfo(this._currentFilenameLong);
-                this._currentFileIsNew = false;
+                this.SetCurrentFile(obj.SafeFileName, obj.FileName, new FileInfo(obj.FileName));
                 WriteCurrentDocumentContentsToFileStream(obj.OpenFile());
                 return false;
             }
             return true;
+        }
+
+        /// <summary>Records the file the editor now shows.</summary>
+        private void SetCurrentFile(string safeName, string fullName, FileInfo fileInfo)
+        {
+            this._currentFilenameShort = safeName;
+            this._currentFilenameLong = fullName;
+            this._currentFileInfo = fileInfo;
+            this._currentFileIsNew = false;
         }
 
         private void OpenFile()
@@ -322,10 +328,12 @@ namespace XamSyntaxEditorStudio_WinForms
 
                 TextDocument document = new TextDocument();
                 document.Language = this._currentLanguageInfo.Language;
+                FileInfo fileInfo;
                 try
                 {
                     // A read or parse failure keeps the previous document in the editor.
-                    document.Load(new FileInfo(dialog.FileName).OpenRead());
+                    fileInfo = new FileInfo(dialog.FileName);
+                    document.Load(fileInfo.OpenRead());
                 }
                 catch (Exception ex)
                 {
@@ -333,10 +341,7 @@ namespace XamSyntaxEditorStudio_WinForms
                         "Error Loading File", System.Windows.Forms.MessageBoxButtons.OK);
                     return;
                 }
-                this._currentFilenameShort = dialog.SafeFileName;
-                this._currentFilenameLong = dialog.FileName;
-                this._currentFileInfo = new FileInfo(_currentFilenameLong);
-                this._currentFileIsNew = false;
+                this.SetCurrentFile(dialog.SafeFileName, dialog.FileName, fileInfo);
 
                 // Assigning the document raises DocumentChanged, which hooks the new document's
                 // events and resets the unsaved flag.

@@ -55,10 +55,7 @@ namespace ChartSamplesExplorerCS.Gallery
 				{
 					components.Dispose();
 				}
-			}
-			// The pictures were loaded from files in Load, so they are this form's to dispose.
-			if (disposing)
-			{
+				// The pictures were loaded from files in Load, so they are this form's to dispose.
 				GalleryControls.DisposeImages(this.ultraPictureBox1, this.ultraPictureBox2, this.ultraPictureBox3, this.ultraPictureBox4);
 			}
 			base.Dispose( disposing );

@@ -72,10 +72,7 @@ namespace ChartSamplesExplorerCS.Gallery
 				{
 					components.Dispose();
 				}
-			}
-			// The pictures were loaded from files in Load, so they are this form's to dispose.
-			if (disposing)
-			{
+				// The pictures were loaded from files in Load, so they are this form's to dispose.
 				GalleryControls.DisposeImages(this.ultraPictureBox1, this.ultraPictureBox2, this.ultraPictureBox3, this.ultraPictureBox4, this.ultraPictureBox5, this.ultraPictureBox6, this.ultraPictureBox7, this.ultraPictureBox8, this.ultraPictureBox9, this.ultraPictureBox10, this.ultraPictureBox11);
 			}
 			base.Dispose( disposing );

@@ -9,15 +9,6 @@ Namespace Gallery
 			InitializeComponent()
 		End Sub
 
-		Private ReadOnly createdFonts As New System.Collections.Generic.List(Of Font)
-
-		Private Sub SetLabelFont(lbl As Label, style As FontStyle)
-			Dim oldFont As Font = lbl.Font
-			lbl.Font = New Font(oldFont.FontFamily, oldFont.Size, style)
-			If createdFonts.RemoveAll(Function(f) f Is oldFont) > 0 Then oldFont.Dispose()
-			createdFonts.Add(lbl.Font)
-		End Sub
-
 		Private Sub picturepanel_MouseEnter(sender As Object, e As EventArgs) Handles ultraPictureBox2.MouseEnter, label1.MouseEnter, ultraPictureBox3.MouseEnter, label2.MouseEnter, ultraPictureBox4.MouseEnter, label3.MouseEnter, ultraPictureBox5.MouseEnter, label4.MouseEnter
 			Cursor = Cursors.Hand
 			' Exact type match, so a subclass of either control is ignored. The sender's parent
@@ -32,7 +23,7 @@ Namespace Gallery
 						DirectCast(ctl, Label).ForeColor = Color.Blue
 						' Only the style is replaced, so the family and size of the designer font
 						' are kept.
-						SetLabelFont(DirectCast(ctl, Label), FontStyle.Underline)
+						GalleryControls.SetLabelFont(DirectCast(ctl, Label), FontStyle.Underline)
 
 					End If
 				Next
@@ -46,7 +37,7 @@ Namespace Gallery
 					End If
 					If ctl.[GetType]() Is GetType(Label) Then
 						DirectCast(ctl, Label).ForeColor = Color.Blue
-						SetLabelFont(DirectCast(ctl, Label), FontStyle.Underline)
+						GalleryControls.SetLabelFont(DirectCast(ctl, Label), FontStyle.Underline)
 
 					End If
 				Next
@@ -65,7 +56,7 @@ Namespace Gallery
 						DirectCast(ctl, Label).ForeColor = Color.Black
 						' A Font built without a style is Regular, which drops the underline set
 						' on enter.
-						SetLabelFont(DirectCast(ctl, Label), FontStyle.Regular)
+						GalleryControls.SetLabelFont(DirectCast(ctl, Label), FontStyle.Regular)
 					End If
 				Next
 			End If
@@ -77,7 +68,7 @@ Namespace Gallery
 					End If
 					If ctl.[GetType]() Is GetType(Label) Then
 						DirectCast(ctl, Label).ForeColor = Color.Black
-						SetLabelFont(DirectCast(ctl, Label), FontStyle.Regular)
+						GalleryControls.SetLabelFont(DirectCast(ctl, Label), FontStyle.Regular)
 
 					End If
 				Next

@@ -25,7 +25,7 @@ Public Partial Class TwoDBarColumnGallery
 					Dim label As System.Windows.Forms.Label = DirectCast(component, System.Windows.Forms.Label)
 					label.ForeColor = Color.Blue
 					' Underline replaces any other style the caption font had.
-					SetLabelFont(label, FontStyle.Underline)
+					GalleryControls.SetLabelFont(label, FontStyle.Underline)
 				End If
 			Next component
 		End If
@@ -38,7 +38,7 @@ Public Partial Class TwoDBarColumnGallery
 				If component.[GetType]() Is GetType(System.Windows.Forms.Label) Then
 					Dim label As System.Windows.Forms.Label = DirectCast(component, System.Windows.Forms.Label)
 					label.ForeColor = Color.Blue
-					SetLabelFont(label, FontStyle.Underline)
+					GalleryControls.SetLabelFont(label, FontStyle.Underline)
 				End If
 			Next component
 		End If
@@ -56,7 +56,7 @@ Public Partial Class TwoDBarColumnGallery
 					Dim label As System.Windows.Forms.Label = DirectCast(component, System.Windows.Forms.Label)
 					label.ForeColor = Color.Black
 					' The Regular style removes the hover underline.
-					SetLabelFont(label, FontStyle.Regular)
+					GalleryControls.SetLabelFont(label, FontStyle.Regular)
 				End If
 			Next component
 		End If
@@ -69,7 +69,7 @@ Public Partial Class TwoDBarColumnGallery
 				If component.[GetType]() Is GetType(System.Windows.Forms.Label) Then
 					Dim label As System.Windows.Forms.Label = DirectCast(component, System.Windows.Forms.Label)
 					label.ForeColor = Color.Black
-					SetLabelFont(label, FontStyle.Regular)
+					GalleryControls.SetLabelFont(label, FontStyle.Regular)
 				End If
 			Next component
 		End If
@@ -110,17 +110,7 @@ Public Partial Class TwoDBarColumnGallery
     End Sub
 
 	Private Sub TwoDBarColumnGallery_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
-		For Each box As UltraPictureBox In New UltraPictureBox() {ultraPictureBox1, ultraPictureBox2, ultraPictureBox3, ultraPictureBox4}
-			Dim img As Object = box.Image
-			box.Image = Nothing
-			If TypeOf img Is IDisposable Then DirectCast(img, IDisposable).Dispose()
-		Next box
-	End Sub
-
-	Private Shared Sub SetLabelFont(ByVal label As System.Windows.Forms.Label, ByVal style As FontStyle)
-		Dim oldFont As Font = label.Font
-		label.Font = New Font(oldFont.FontFamily, oldFont.Size, style)
-		If label.Parent IsNot Nothing AndAlso oldFont IsNot label.Parent.Font AndAlso oldFont IsNot Control.DefaultFont Then oldFont.Dispose()
+		GalleryControls.DisposeImages(ultraPictureBox1, ultraPictureBox2, ultraPictureBox3, ultraPictureBox4)
 	End Sub
 End Class
 End Namespace

@@ -25,9 +25,7 @@ Namespace Gallery
 						label.ForeColor = Color.Blue
 						' A new Font is built because Font objects cannot be changed; only the
 						' style becomes Underline, and family and size stay the same.
-						Dim oldFont As Font = label.Font
-						label.Font = New Font(label.Font.FontFamily, label.Font.Size, System.Drawing.FontStyle.Underline)
-						If oldFont IsNot picturepanel.Font Then oldFont.Dispose()
+						GalleryControls.SetLabelFont(label, System.Drawing.FontStyle.Underline)
 					End If
 				Next
 			End If
@@ -40,9 +38,7 @@ Namespace Gallery
 					If TypeOf ctrl Is Label Then
 						Dim label As Label = CType(ctrl, Label)
 						label.ForeColor = Color.Blue
-						Dim oldFont As Font = label.Font
-						label.Font = New Font(label.Font.FontFamily, label.Font.Size, System.Drawing.FontStyle.Underline)
-						If oldFont IsNot picturepanel.Font Then oldFont.Dispose()
+						GalleryControls.SetLabelFont(label, System.Drawing.FontStyle.Underline)
 					End If
 				Next
 			End If
@@ -59,11 +55,8 @@ Namespace Gallery
 					If TypeOf ctrl Is Label Then
 						Dim label As Label = CType(ctrl, Label)
 						label.ForeColor = Color.Black
-						' Leaving out the style argument gives a Regular font, which removes the
-						' underline added on enter.
-						Dim oldFont As Font = label.Font
-						label.Font = New Font(label.Font.FontFamily, label.Font.Size)
-						If oldFont IsNot picturepanel.Font Then oldFont.Dispose()
+						' The Regular style removes the underline added on enter.
+						GalleryControls.SetLabelFont(label, System.Drawing.FontStyle.Regular)
 					End If
 				Next
 			End If
@@ -76,9 +69,7 @@ Namespace Gallery
 					If TypeOf ctrl Is Label Then
 						Dim label As Label = CType(ctrl, Label)
 						label.ForeColor = Color.Black
-						Dim oldFont As Font = label.Font
-						label.Font = New Font(label.Font.FontFamily, label.Font.Size)
-						If oldFont IsNot picturepanel.Font Then oldFont.Dispose()
+						GalleryControls.SetLabelFont(label, System.Drawing.FontStyle.Regular)
 					End If
 				Next
 			End If

@@ -1,4 +1,3 @@
-Imports System.Collections.Generic
 Imports Infragistics.Win.Misc
 Imports Infragistics.Win.UltraWinEditors
 
@@ -7,13 +6,6 @@ Public Partial Class TwoDFinancialGallery
     Inherits Form
     Public Sub New()
         InitializeComponent()
-    End Sub
-    Private ReadOnly hoverFonts As New HashSet(Of System.Drawing.Font)()
-    Private Sub SetLabelFontStyle(lbl As Label, style As FontStyle)
-        Dim oldFont As System.Drawing.Font = lbl.Font
-        lbl.Font = New System.Drawing.Font(oldFont.FontFamily, oldFont.Size, style)
-        hoverFonts.Add(lbl.Font)
-        If hoverFonts.Remove(oldFont) Then oldFont.Dispose()
     End Sub
     ''' <summary>
     ''' Shared by the thumbnail and the caption, so hovering either one highlights the whole gallery
@@ -34,7 +26,7 @@ Public Partial Class TwoDFinancialGallery
                     lbl.ForeColor = System.Drawing.Color.Blue
                     ' Font properties are read-only, so a new Font is built. The style becomes
                     ' Underline alone, replacing any other style.
-                    SetLabelFontStyle(lbl, FontStyle.Underline)
+                    GalleryControls.SetLabelFont(lbl, FontStyle.Underline)
                 End If
             Next
 
@@ -48,7 +40,7 @@ Public Partial Class TwoDFinancialGallery
                 If con.GetType() Is GetType(Label) Then
                     Dim lbl As Label = CType(con, Label)
                     lbl.ForeColor = System.Drawing.Color.Blue
-                    SetLabelFontStyle(lbl, FontStyle.Underline)
+                    GalleryControls.SetLabelFont(lbl, FontStyle.Underline)
                 End If
             Next
 
@@ -71,7 +63,7 @@ Public Partial Class TwoDFinancialGallery
                     Dim lbl As Label = CType(con, Label)
                     lbl.ForeColor = System.Drawing.Color.Black
                     ' With the Regular style the font comes back Regular, dropping the underline.
-                    SetLabelFontStyle(lbl, FontStyle.Regular)
+                    GalleryControls.SetLabelFont(lbl, FontStyle.Regular)
                 End If
             Next
 
@@ -85,7 +77,7 @@ Public Partial Class TwoDFinancialGallery
                 If con.GetType() Is GetType(Label) Then
                     Dim lbl As Label = CType(con, Label)
                     lbl.ForeColor = System.Drawing.Color.Black
-                    SetLabelFontStyle(lbl, FontStyle.Regular)
+                    GalleryControls.SetLabelFont(lbl, FontStyle.Regular)
                 End If
             Next
 

@@ -143,11 +143,7 @@ Public Class TwoDLineSplineGallery
 
     Private Sub TwoDLineSplineGallery_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
         ' Releases the images loaded in Load, along with their open files.
-        For Each box As Infragistics.Win.UltraWinEditors.UltraPictureBox In New Infragistics.Win.UltraWinEditors.UltraPictureBox() {ultraPictureBox1, ultraPictureBox2, ultraPictureBox3, ultraPictureBox4, ultraPictureBox5, ultraPictureBox6}
-            Dim img As Object = box.Image
-            box.Image = Nothing
-            If TypeOf img Is IDisposable Then CType(img, IDisposable).Dispose()
-        Next
+        GalleryControls.DisposeImages(ultraPictureBox1, ultraPictureBox2, ultraPictureBox3, ultraPictureBox4, ultraPictureBox5, ultraPictureBox6)
     End Sub
 End Class
 End Namespace

@@ -1,4 +1,3 @@
-Imports System.Collections.Generic
 Imports System.Drawing
 Imports System.Windows.Forms
 
@@ -6,20 +5,8 @@ Namespace Gallery
 Partial Public Class TwoDPieDoughnutGallery
     Inherits Form
 
-    Private ReadOnly createdFonts As New List(Of Font)()
-
     Public Sub New()
         InitializeComponent()
-    End Sub
-
-    Private Sub SetLabelFont(ByVal label As Label, ByVal style As FontStyle)
-        Dim oldFont As Font = label.Font
-        Dim newFont As New Font(oldFont.FontFamily, oldFont.Size, style)
-        label.Font = newFont
-        createdFonts.Add(newFont)
-        If createdFonts.RemoveAll(Function(f) f Is oldFont) > 0 Then
-            oldFont.Dispose()
-        End If
     End Sub
 
     Private Sub picturepanel_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles ultraPictureBox3.MouseEnter, ultraPictureBox2.MouseEnter, ultraPictureBox1.MouseEnter, label2.MouseEnter, _
@@ -43,7 +30,7 @@ Partial Public Class TwoDPieDoughnutGallery
                     label.ForeColor = Color.Blue
                     ' Building the font with only Underline drops any bold or italic style the
                     ' caption had.
-                    SetLabelFont(label, FontStyle.Underline)
+                    GalleryControls.SetLabelFont(label, FontStyle.Underline)
                 End If
             Next
         End If
@@ -60,7 +47,7 @@ Partial Public Class TwoDPieDoughnutGallery
                 If ctrl.[GetType]() Is GetType(Label) Then
                     Dim label As Label = DirectCast(ctrl, Label)
                     label.ForeColor = Color.Blue
-                    SetLabelFont(label, FontStyle.Underline)
+                    GalleryControls.SetLabelFont(label, FontStyle.Underline)
                 End If
             Next
         End If
@@ -84,7 +71,7 @@ Partial Public Class TwoDPieDoughnutGallery
                     label.ForeColor = Color.Black
                     ' The Regular style removes the underline added
                     ' on enter.
-                    SetLabelFont(label, FontStyle.Regular)
+                    GalleryControls.SetLabelFont(label, FontStyle.Regular)
                 End If
             Next
         End If
@@ -101,7 +88,7 @@ Partial Public Class TwoDPieDoughnutGallery
                 If ctrl.[GetType]() Is GetType(Label) Then
                     Dim label As Label = DirectCast(ctrl, Label)
                     label.ForeColor = Color.Black
-                    SetLabelFont(label, FontStyle.Regular)
+                    GalleryControls.SetLabelFont(label, FontStyle.Regular)
                 End If
             Next
         End If

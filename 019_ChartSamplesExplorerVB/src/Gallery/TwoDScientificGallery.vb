@@ -5,16 +5,6 @@ Partial Public Class TwoDScientificGallery
         InitializeComponent()
     End Sub
 
-    Private ReadOnly createdFonts As New System.Collections.Generic.List(Of Font)
-
-    Private Sub SetLabelFont(ByVal lbl As Label, ByVal style As FontStyle)
-        Dim old As Font = lbl.Font
-        Dim created As New Font(old.FontFamily, old.Size, style)
-        lbl.Font = created
-        If createdFonts.Remove(old) Then old.Dispose()
-        createdFonts.Add(created)
-    End Sub
-
     Private Sub picturepanel_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ultraPictureBox1.MouseEnter, label10.MouseEnter
         Me.Cursor = Cursors.Hand
 
@@ -32,7 +22,7 @@ Partial Public Class TwoDScientificGallery
                     lbl.ForeColor = Color.Blue
                     ' This font has only the Underline style, so any bold or italic from the
                     ' designer is dropped.
-                    SetLabelFont(lbl, FontStyle.Underline)
+                    GalleryControls.SetLabelFont(lbl, FontStyle.Underline)
                 End If
             Next
         End If
@@ -46,7 +36,7 @@ Partial Public Class TwoDScientificGallery
                 If ctl.GetType() Is GetType(Label) Then
                     Dim lbl As Label = DirectCast(ctl, Label)
                     lbl.ForeColor = Color.Blue
-                    SetLabelFont(lbl, FontStyle.Underline)
+                    GalleryControls.SetLabelFont(lbl, FontStyle.Underline)
                 End If
             Next
         End If
@@ -66,7 +56,7 @@ Partial Public Class TwoDScientificGallery
                     lbl.ForeColor = Color.Black
                     ' The Regular style clears the underline set
                     ' on enter.
-                    SetLabelFont(lbl, FontStyle.Regular)
+                    GalleryControls.SetLabelFont(lbl, FontStyle.Regular)
                 End If
             Next
         End If
@@ -80,7 +70,7 @@ Partial Public Class TwoDScientificGallery
                 If ctl.GetType() Is GetType(Label) Then
                     Dim lbl As Label = DirectCast(ctl, Label)
                     lbl.ForeColor = Color.Black
-                    SetLabelFont(lbl, FontStyle.Regular)
+                    GalleryControls.SetLabelFont(lbl, FontStyle.Regular)
                 End If
             Next
         End If

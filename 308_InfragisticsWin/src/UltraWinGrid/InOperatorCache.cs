@@ -10,10 +10,6 @@ namespace Infragistics.Win.UltraWinGrid
     internal class InOperatorCache
     {
         /// <summary>
-        /// The filter condition whose filter value is cached
-        /// </summary>
-        FilterCondition filterCondition;
-        /// <summary>
         /// The last filter value
         /// </summary>
         object lastValue;
@@ -44,7 +40,6 @@ namespace Infragistics.Win.UltraWinGrid
         public InOperatorCache(FilterCondition filterCondition, object lastValue, System.Collections.IEnumerable items, bool isCaseInsensitive)
         {
             // The column's data type is captured here so that IsValid compares against the type the cache was built for.
-            this.filterCondition = filterCondition;
             this.dataType = filterCondition.Column.DataType;
             this.lastValue = lastValue;
             this.items = items;
@@ -89,7 +84,7 @@ namespace Infragistics.Win.UltraWinGrid
         /// <returns>True if the argument value is in the set of cached keys, otherwise false.</returns>
         internal bool IsMatch(object value, FilterCondition filterCondition)
         {
-            // The filterCondition passed here is the caller's, not the one stored at construction,
+            // The filterCondition passed here is the caller's, not the one given at construction,
             // so matching follows the condition making the call.
             return this.cachedInOperand.IsMatch( value, filterCondition );
         }

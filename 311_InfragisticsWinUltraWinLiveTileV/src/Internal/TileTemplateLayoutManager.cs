@@ -2450,10 +2450,11 @@ namespace Infragistics.Win.UltraWinLiveTileView.Internal
             // The block column takes a third of the tile width, less a small gap. Example: width
             // 310, paddingSmall 6 gives 103 - 6 = 97.
             int widthConstrainEx = width / 3 - paddingSmall;
+            Point blockLocation = new Point(width - widthConstrainEx - paddingSmall, height);
 
             if (string.IsNullOrEmpty(text) == false)
             {
-                location = new Point(width - widthConstrainEx - paddingSmall, height);
+                location = blockLocation;
 
                 textElement = new LiveTileContentTextElement(text, 1, TileTemplateTextSize.Block);
                 textElement.RightAlign = true;
@@ -2469,9 +2470,16 @@ namespace Infragistics.Win.UltraWinLiveTileView.Internal
             textElementSub.RightAlign = true;
 
             // The sub-block is placed directly under the block text element, using the block's
-            // measured height.
-            location = textElement != null ? textElement.Bounds.Location : new Point(width - widthConstrainEx - paddingSmall, height);
-            location.Offset(0, textElement != null ? textElement.Bounds.Height : 0);
+            // measured height, or where the block would start when there is none.
+            if (textElement != null)
+            {
+                location = textElement.Bounds.Location;
+                location.Offset(0, textElement.Bounds.Height);
+            }
+            else
+            {
+                location = blockLocation;
+            }
 
             size = textElementSub.GetDefaultSize(metrics, resolutionScale, textWidthConstrain);
 

@@ -71,12 +71,12 @@ namespace SamplesBrowser.Validation {
 					}
 				}
 
-				ultraToolbarsManager1.Tools["Rebuild Solution"].SharedProps.Visible = false;
-				ultraToolbarsManager1.Tools["Rebuild Solution"].SharedProps.Tag = null;
+				ToolBase rebuildSolutionButton = ultraToolbarsManager1.Tools["Rebuild Solution"];
+				rebuildSolutionButton.SharedProps.Visible = false;
+				rebuildSolutionButton.SharedProps.Tag = null;
 
 				switch (errorType) {
 					case ErrorType.AssemblyFileForProjectNotFound:
-						ToolBase rebuildSolutionButton = ultraToolbarsManager1.Tools["Rebuild Solution"];
 						rebuildSolutionButton.SharedProps.Visible = Utilities.DoesFileExist(assemblyFullPath);
 						rebuildSolutionButton.SharedProps.Tag = assemblyFullPath;
 						break;

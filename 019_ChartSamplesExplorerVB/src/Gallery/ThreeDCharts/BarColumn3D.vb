@@ -7,6 +7,9 @@ Imports Infragistics.UltraChart.Shared.Events
 Namespace Gallery.ThreeDCharts
 Public Class BarColumn3D
     Inherits System.Windows.Forms.Form
+
+    Private chartBackgroundImage As System.Drawing.Image
+
     Public Sub New()
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
@@ -21,21 +24,22 @@ Public Class BarColumn3D
 
         ' FromFile throws if the image is missing under Config.ImagePath, and it keeps the file
         ' open for as long as the Image lives.
-        ultraChart1.BackgroundImage = System.Drawing.Image.FromFile((Config.ImagePath + "/chart_gray_bg.jpg"))
+        chartBackgroundImage = System.Drawing.Image.FromFile((Config.ImagePath + "/chart_gray_bg.jpg"))
+        ultraChart1.BackgroundImage = chartBackgroundImage
 
         Me.ultraChart2.Data.DataSource = Config.ChartDataSet.BarColumnData
         Me.ultraChart2.Data.DataBind()
 
-        ultraChart2.BackgroundImage = System.Drawing.Image.FromFile((Config.ImagePath + "/chart_gray_bg.jpg"))
+        ultraChart2.BackgroundImage = chartBackgroundImage
     End Sub
 
     Private Sub BarColumn3D_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
-        Dim bg1 As System.Drawing.Image = ultraChart1.BackgroundImage
-        Dim bg2 As System.Drawing.Image = ultraChart2.BackgroundImage
         ultraChart1.BackgroundImage = Nothing
         ultraChart2.BackgroundImage = Nothing
-        If bg1 IsNot Nothing Then bg1.Dispose()
-        If bg2 IsNot Nothing Then bg2.Dispose()
+        If chartBackgroundImage IsNot Nothing Then
+            chartBackgroundImage.Dispose()
+            chartBackgroundImage = Nothing
+        End If
     End Sub
 
 

@@ -109,22 +109,6 @@ Public Class Function_Combin
 
     End Function
 
-    Private Function Factorial(ByVal number As Long) As Long
-        Return Factorial(number, number)
-    End Function
-
-    ''' <summary>
-    ''' Multiplies number downward for goFor terms, stopping early at zero; either argument being
-    ''' zero gives 1.
-    ''' </summary>
-    Private Function Factorial(ByVal number As Long, ByVal goFor As Long) As Long
-        If (number = 0) Or (goFor = 0) Then
-            Return 1
-        Else
-            Return number * Factorial(number - 1, goFor - 1)
-        End If
-    End Function
-
 #End Region
 End Class
 

@@ -593,26 +593,26 @@ namespace Infragistics.Diagnostics
 					try
 					{
 						string webServiceURL = GetDiagnosticsWebServiceURL();
-						// An empty address counts as a failure, so the clipboard and message steps
-						// below still run.
-						if (webServiceURL == string.Empty)
-							throw new InvalidOperationException();
-
-						IssueReporter reporter = new IssueReporter();
-						// This replaces the default Url set in the IssueReporter constructor with
-						// the resolved address.
-						reporter.Url = webServiceURL;
-						Message message = new Message();
-						message.MessageType = MessageTypes.Request;
-						message.ContentType = "xml";
-						message.Text = new string[]
-									   {
-										   reportXml
-									   };
-						Message response = reporter.SubmitApplicationDiagnosticReport( 1, message );
-						// Only ResponseSuccess counts. Any other message type, or any exception,
-						// is a failure.
-						succeeded = ( response.MessageType == MessageTypes.ResponseSuccess );
+						// An empty address counts as a failure: succeeded stays false, so the clipboard
+						// and message steps below still run.
+						if (webServiceURL != string.Empty)
+						{
+							IssueReporter reporter = new IssueReporter();
+							// This replaces the default Url set in the IssueReporter constructor with
+							// the resolved address.
+							reporter.Url = webServiceURL;
+							Message message = new Message();
+							message.MessageType = MessageTypes.Request;
+							message.ContentType = "xml";
+							message.Text = new string[]
+										   {
+											   reportXml
+										   };
+							Message response = reporter.SubmitApplicationDiagnosticReport( 1, message );
+							// Only ResponseSuccess counts. Any other message type, or any exception,
+							// is a failure.
+							succeeded = ( response.MessageType == MessageTypes.ResponseSuccess );
+						}
 					}
 					catch ( Exception )
 					{

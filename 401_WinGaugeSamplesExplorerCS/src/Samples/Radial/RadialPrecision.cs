@@ -175,9 +175,8 @@ namespace WinGaugeSamplesExplorerCS.Samples.Radial
 
 		private void RadialPrecision_Load(object sender, System.EventArgs e)
 		{
-			// Sets the editor again on load and runs the ValueChanged handler so the needle gets
-			// the editor's precision.
-			this.ultraNumericEditor1.Value = 1D;
+			// The designer sets the editor's value before it hooks ValueChanged, so the handler is
+			// run here once to give the needle the editor's precision.
 			this.ultraNumericEditor1_ValueChanged(this.ultraNumericEditor1, EventArgs.Empty);
 		}
 	}
