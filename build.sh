@@ -35,6 +35,10 @@ import glob, sys, xml.etree.ElementTree as ET
 ran = [a for f in glob.glob('tests/bin/results-*.xml') for a in ET.parse(f).getroot().iter('assembly')]
 n = lambda k: sum(int(a.get(k, 0)) for a in ran)
 missing = int(sys.argv[1]) - len(ran)
+for a in ran:
+    for t in a.iter('test'):
+        if t.get('result') == 'Fail': print('FAILED: ' + t.get('name'))
+    for e in a.iter('error'): print('ERROR: ' + a.get('name', '') + ' ' + (e.get('name') or e.get('type') or ''))
 print(f"{n('passed')} passed, {n('failed') + n('errors')} failed, {n('skipped')} skipped" + (f", {missing} test assemblies without results" if missing else ""))
 sys.exit(1 if n('failed') + n('errors') or missing else 0)
 PY

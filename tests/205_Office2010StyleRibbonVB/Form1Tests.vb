@@ -158,6 +158,8 @@ Public Class Form1Tests
     Public Sub DisplayButton_ShowsTheMenuWithTheCalendarContent()
         Dim form = Shown()
         Try
+            ' The pointer is on the button it clicks, not where an earlier test left it: over the menu it would pick another item.
+            Cursor.Position = form.btnDisplayAppMenu2010.PointToScreen(New Point(form.btnDisplayAppMenu2010.Width \ 2, form.btnDisplayAppMenu2010.Height \ 2))
             form.btnDisplayAppMenu2010.PerformClick()
             Application.DoEvents()
             Dim content = form.UltraToolbarsManager1.Tools("PopupContainerControlTool")

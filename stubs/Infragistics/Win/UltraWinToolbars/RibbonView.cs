@@ -223,6 +223,12 @@ namespace Infragistics.Win.UltraWinToolbars
 					ReleaseCapture(dropDown);
 					dropDown.Dispose();
 				}
+			// The application menu, open as the ribbon goes (its form closing), closes with it: Mono would go on painting it with no strip to hang from.
+			if (disposing && this.fileButton != null && !this.fileButton.IsDisposed && this.fileButton.DropDown.Visible)
+			{
+				this.fileButton.HideDropDown();
+				ReleaseCapture(this.fileButton.DropDown);
+			}
 			if (disposing)
 				ReleaseCaptures(this);
 			Application.Idle -= this.OnIdle;
