@@ -26,8 +26,8 @@ Partial Public Class SampleForm
         CType(tileImage.Image, MultiResolutionTileImageSet).Scaling = ImageScaling.Proportion
 
         ' There is no Case Else, so an unlisted name falls through silently with the frame already
-        ' added. Each case builds a new content object, fills its image sets, and only then
-        ' assigns it to the frame.
+        ' added. Each case builds a new content object (the Image case uses tileImage), fills its
+        ' image sets, and only then assigns it to the frame.
         Select Case template
 
             ' "Block" and "BlockAndText01" are two names for the same content type. Removing
@@ -62,7 +62,7 @@ Partial Public Class SampleForm
                 Exit Select
             Case "Image"
                 ' This image set uses the same four files and sizes as BlockAndText02.
-                Dim tileLargeImage As New TileLargeImage()
+                Dim tileLargeImage As TileLargeImage = tileImage
 
                 ' set the imageset for each resolution
                 tileLargeImage.Image.AllResolutions.Image = GetImage("Large_Tile_01_310x310")
