@@ -119,7 +119,7 @@ Partial Public Class SamplesForm
 
         With e.Layout.Override
             .ActiveAppearancesEnabled = DefaultableBoolean.[False]
-            .AllowDelete = DefaultableBoolean.[True]
+            .AllowDelete = DefaultableBoolean.[False]
             .CellClickAction = CellClickAction.RowSelect
             .NoRowsInDataSourceMessageEnabled = DefaultableBoolean.[True]
             .NoRowsInDataSourceMessageText = My.Resources.EmptyGridRowText_NoAppointments
