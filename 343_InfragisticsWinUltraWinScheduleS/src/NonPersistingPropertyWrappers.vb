@@ -375,15 +375,16 @@ Public Class OwnerRecurringDateSettingsPropertyGridWrapper
 
                 ' Get the value from the recurrence dialog
                 '
-                Dim frm As New RecurrenceDialog(dateRecurrence)
-                frm.ShowDialog()
-                ' Only an OK result returns the dialog's recurrence. Cancel or any other
-                ' result falls through and returns the original value, so the grid assigns
-                ' back the same object.
-                Select Case frm.Result
-                    Case RecurrenceDialogResult.OK
-                        Return frm.DateRecurrence
-                End Select
+                Using frm As New RecurrenceDialog(dateRecurrence)
+                    frm.ShowDialog()
+                    ' Only an OK result returns the dialog's recurrence. Cancel or any other
+                    ' result falls through and returns the original value, so the grid assigns
+                    ' back the same object.
+                    Select Case frm.Result
+                        Case RecurrenceDialogResult.OK
+                            Return frm.DateRecurrence
+                    End Select
+                End Using
             End If
 
             Return value
