@@ -23,6 +23,9 @@ Public Class frmMain
 
            ' Passing the components container means these objects are disposed along with the
            ' form.
+           If Me.components Is Nothing Then
+               Me.components = New System.ComponentModel.Container()
+           End If
            Me.calendarInfo = New UltraCalendarInfo(Me.components)
            Me.calendarLook = New UltraCalendarLook(Me.components)
 
