@@ -174,6 +174,7 @@ Public Class Form1
         ' named references start with.
         Me.coMilesInRace.SelectedIndex = 2
         Me.coRefreshInterval.SelectedIndex = 0
+        MyBase.OnLoad(e)
     End Sub
 
     ''' <summary>
