@@ -141,8 +141,8 @@ Namespace SamplesExplorer
         ''' </summary>
         ''' <returns>DataSet containing customers</returns>
         Public Function GetCustomers() As DataSet
-            ' The same instance is returned on every call. It can lack a Customers table if
-            ' loading failed.
+            ' The same instance is returned on every call. A loading failure is raised by the
+            ' constructor instead.
             Return dsWithCustomerRecords
         End Function ' GetCustomers
 
@@ -159,13 +159,14 @@ Namespace SamplesExplorer
 
             Me.adapterCustomers = myReader
 
-            ' Any exception is caught and dropped. A missing or unreadable database can leave this
-            ' data set without a Customers table, and the caller gets no error.
+            ' Any exception is passed on to the caller. A missing or unreadable database makes the
+            ' constructor fail instead of leaving this data set without a Customers table.
             Try
                 myReader.SelectCommand = New OleDbCommand("SELECT * FROM Customers WHERE Country = '" & "India" & "'", connNwind)
                 myReader.Fill(dsWithEmptyRecords, "Customers")
 
             Catch ex As System.Exception
+                Throw
             End Try
 
         End Sub ' CreateEmptyRecordsAdapter
@@ -183,13 +184,14 @@ Namespace SamplesExplorer
 
             Me.adapterCustomers = myReader
 
-            ' A failure here is dropped in the same way and can leave this data set without
+            ' A failure here is passed on in the same way instead of leaving this data set without
             ' customer rows.
             Try
                 myReader.SelectCommand = New OleDbCommand("SELECT * FROM Customers", connNwind)
                 myReader.Fill(dsWithCustomerRecords, "Customers")
 
             Catch ex As System.Exception
+                Throw
             End Try
 
         End Sub ' CreateCustomersAdapter
