@@ -376,7 +376,7 @@ Partial Public Class frm51MiscFeatures
         If Not band.ParentBand Is Nothing Then
             ' The first row found in the band is made visible. Its ancestors are expanded, then
             ' each ancestor is scrolled into view in turn, from the nearest parent up to the root
-            ' row.
+            ' row, and the found row itself is scrolled into view last.
             Dim ancesteorRow As UltraGridRow = Me.FindRowInBand(band.Layout.Rows, band)
             If Not ancesteorRow Is Nothing Then
                 ancesteorRow.ExpandAncestors()
@@ -386,6 +386,7 @@ Partial Public Class frm51MiscFeatures
                     row = row.ParentRow
                     band.Layout.Grid.ActiveRowScrollRegion.ScrollRowIntoView(row)
                 End While
+                band.Layout.Grid.ActiveRowScrollRegion.ScrollRowIntoView(ancesteorRow)
             End If
         End If
     End Sub
