@@ -123,6 +123,7 @@ Public Class HeaderCheckBoxCreationFilter
                 chkUIEl.CheckState = chkSt
 
                 ' Set up the click handlers
+                RemoveHandler chkUIEl.ElementClick, AddressOf OnCheckBoxUIElementElementClick
                 AddHandler chkUIEl.ElementClick, AddressOf OnCheckBoxUIElementElementClick
 
                 ' Add the CheckBoxUIElement to the parent
@@ -141,7 +142,7 @@ Public Class HeaderCheckBoxCreationFilter
                     ' For a header at X 100, Y 0, 20 px high, with a 13 by 13 check: the check
                     ' goes to (103, 4), because CInt rounds 3.5 to the even 4, and the text starts
                     ' at X 119.
-                    txtUIEl.Rect = New Rectangle(chkUIEl.Rect.Right + 3, txtUIEl.Rect.Y, parent.Rect.Width - (chkUIEl.Rect.Right - parent.Rect.X), txtUIEl.Rect.Height)
+                    txtUIEl.Rect = New Rectangle(chkUIEl.Rect.Right + 3, txtUIEl.Rect.Y, parent.Rect.Width - (chkUIEl.Rect.Right + 3 - parent.Rect.X), txtUIEl.Rect.Height)
                 Else
                     ' If we could not find the one we want, don't do anything.
                     Return
