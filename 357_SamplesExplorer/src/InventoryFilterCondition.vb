@@ -54,7 +54,7 @@ Public Class InventoryFilterCondition
                     Return False
                 End If
 
-                result = (proportion > 3)
+                result = (proportion >= 3)
                 Exit Select
             Case InventoryLevel.Normal
                 ' Stock with no reorder level counts as Normal; High and Low reject such rows.
