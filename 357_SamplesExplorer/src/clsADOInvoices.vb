@@ -553,18 +553,21 @@ Public Class clsADOInvoices
 				.Connection.Close()
 			End If
 			.Connection.Open()
-			Dim Reader As OleDbDataReader = Command.ExecuteReader
+			Dim Reader As OleDbDataReader = Nothing
+			Try
+				Reader = Command.ExecuteReader
 
-			' Get data
-			With Reader
-				.Read()
-				GetSKU = .GetString(0)
-
+				' Get data
+				With Reader
+					.Read()
+					GetSKU = .GetString(0)
+				End With
+			Finally
 				' Tidy up
 				'
-				.Close()
-			End With
-			.Connection.Close()
+				If Reader IsNot Nothing Then Reader.Close()
+				.Connection.Close()
+			End Try
 		End With
 
 	End Function
@@ -592,18 +595,21 @@ Public Class clsADOInvoices
 				.Connection.Close()
 			End If
 			.Connection.Open()
-			Dim Reader As OleDbDataReader = Command.ExecuteReader
+			Dim Reader As OleDbDataReader = Nothing
+			Try
+				Reader = Command.ExecuteReader
 
-			' Get data
-			With Reader
-				.Read()
-				GetName = .GetString(0)
-
+				' Get data
+				With Reader
+					.Read()
+					GetName = .GetString(0)
+				End With
+			Finally
 				' Tidy up
 				'
-				.Close()
-			End With
-			.Connection.Close()
+				If Reader IsNot Nothing Then Reader.Close()
+				.Connection.Close()
+			End Try
 		End With
 
 	End Function
@@ -634,18 +640,21 @@ Public Class clsADOInvoices
 				.Connection.Close()
 			End If
 			.Connection.Open()
-			Dim Reader As OleDbDataReader = Command.ExecuteReader
+			Dim Reader As OleDbDataReader = Nothing
+			Try
+				Reader = Command.ExecuteReader
 
-			' Get data
-			With Reader
-				.Read()
-				GetPrice = .GetDecimal(0)
-
+				' Get data
+				With Reader
+					.Read()
+					GetPrice = .GetDecimal(0)
+				End With
+			Finally
 				' Tidy up
 				'
-				.Close()
-			End With
-			.Connection.Close()
+				If Reader IsNot Nothing Then Reader.Close()
+				.Connection.Close()
+			End Try
 
 		End With
 
