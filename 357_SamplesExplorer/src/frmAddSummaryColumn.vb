@@ -23,6 +23,7 @@ Public Class frmAddSummaryColumn
 	Public m_OriginalType As UltraWinGrid.SummaryType
 	Public m_OriginalPosition As UltraWinGrid.SummaryPosition
 	Public m_bAdd As Boolean = True
+	Private m_bAccepted As Boolean = False
 
 	Public Sub ShowMe(ByVal column As UltraWinGrid.UltraGridColumn)
 		If column Is Nothing Then
@@ -55,6 +56,7 @@ Public Class frmAddSummaryColumn
 
 		Dim j As UltraWinGrid.SummarySettings
 		Me.m_bAdd = True
+		Me.m_bAccepted = False
 		' Only the first summary whose source column is this column is edited; any later ones are
 		' left alone.
 		For Each j In Me.m_Column.Band.Summaries
@@ -101,6 +103,13 @@ Public Class frmAddSummaryColumn
 	End Sub
 
 	Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+		Me.Close()
+	End Sub
+
+	Private Sub frmAddSummaryColumn_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+		If Me.m_bAccepted = True Or Me.m_Summary Is Nothing Then
+			Return
+		End If
 		If Me.m_bAdd = True Then
 			Me.m_Column.Band.Summaries.Remove(Me.m_Summary)
 		End If
@@ -109,10 +118,10 @@ Public Class frmAddSummaryColumn
 			Me.m_Summary.SummaryPosition = Me.m_OriginalPosition
 			Me.m_Summary.SummaryType = Me.m_OriginalType
 		End If
-		Me.Close()
 	End Sub
 
 	Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
+		Me.m_bAccepted = True
 		Me.Close()
 	End Sub
 
