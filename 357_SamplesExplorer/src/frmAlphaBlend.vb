@@ -208,6 +208,8 @@ Public Class frmAlphaBlend
 		'	Load the data into the UltraGrid
 		LoadFlightsData()
 
+		UpdateDisplay()
+
 	End Sub
 
 	Private Sub LoadFlightsData()
