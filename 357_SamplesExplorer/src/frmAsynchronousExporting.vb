@@ -93,6 +93,7 @@ Public Class frmAsynchronousExporting
         regKey = regKey.OpenSubKey(String.Format("Infragistics\NetAdvantage\Net\Full\WinForms\CLR4x\Version{0}\WinDataDir", wpVersion), False)
         ' An empty name reads the key's default value, which holds the data folder.
         Dim filepath As String = TryCast(regKey.GetValue(String.Empty), String)
+        regKey.Close()
 
         'Load the grid with the sample data
         gridData.DataSource = ParseUNDataXML(filepath & "\IMF_ExchangeRates.xml")
