@@ -157,6 +157,9 @@ Public Class frmColumnChooser
 
     Private ReadOnly Property SelectedColumn() As UltraGridColumn
         Get
+            If ultraComboEditorColumn.SelectedItem Is Nothing Then
+                Return Nothing
+            End If
             Return CType(ultraComboEditorColumn.SelectedItem.DataValue, UltraGridColumn)
         End Get
     End Property
@@ -196,7 +199,7 @@ Public Class frmColumnChooser
                 column.ExcludeFromColumnChooser = ExcludeFromColumnChooser.[False]
             End If
         Else
-            column.ExcludeFromColumnChooser = ExcludeFromColumnChooser.[False]
+            ' No column is selected, so there is nothing to update.
         End If
     End Sub
 
