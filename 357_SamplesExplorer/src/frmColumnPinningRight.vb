@@ -30,6 +30,8 @@ Namespace SamplesExplorer
 			' This runs after binding so the handler can reach the Comments column and pin it on
 			' the right. The designer starts every option at index 0 (False).
 			optComments.CheckedIndex = 1
+			' The index may already be 1 after a rebind, which raises no change event, so apply it here.
+			optionSet_ValueChanged(optComments, System.EventArgs.Empty)
 		End Sub
 
 #End Region ' # End Constructor
