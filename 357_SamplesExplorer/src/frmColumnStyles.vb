@@ -359,12 +359,12 @@ done:
                 ' reaches the named cases below.
                 Select Case rsLocal.Columns(j).ColumnName
                     Case ColumnTypeNames(0).ToString
-                        ' With bounds 0 and 42 this is CInt(41 * r), so the index runs from 0 to
-                        ' 41. For example, r = 0.99 gives 40.59, which rounds to 41.
-                        iRand = CInt((arrNames.GetUpperBound(0) - (arrNames.GetLowerBound(0) + 1)) * rnd.NextDouble() + arrNames.GetLowerBound(0))
+                        ' With bounds 0 and 42 this is CInt(42 * r), so the index runs from 0 to
+                        ' 42. For example, r = 0.99 gives 41.58, which rounds to 42.
+                        iRand = CInt((arrNames.GetUpperBound(0) - arrNames.GetLowerBound(0)) * rnd.NextDouble() + arrNames.GetLowerBound(0))
                         rowLocal(j) = arrNames(iRand).ToString
                     Case ColumnTypeNames(1).ToString
-                        iRand = CInt((arrNames.GetUpperBound(0) - (arrNames.GetLowerBound(0) + 1)) * rnd.NextDouble() + arrNames.GetLowerBound(0))
+                        iRand = CInt((arrNames.GetUpperBound(0) - arrNames.GetLowerBound(0)) * rnd.NextDouble() + arrNames.GetLowerBound(0))
                         rowLocal(j) = arrNames(iRand)
                     Case ColumnTypeNames(2).ToString
                         ' Values lie in [10, 10001), since NextDouble is below 1.
@@ -377,10 +377,10 @@ done:
                     Case ColumnTypeNames(4).ToString
                         rowLocal(j) = CBool(Int((2 * rnd.NextDouble()) + -1))
                     Case ColumnTypeNames(5).ToString
-                        iRand = CInt((arrNames.GetUpperBound(0) - (arrNames.GetLowerBound(0) + 1)) * rnd.NextDouble() + arrNames.GetLowerBound(0))
+                        iRand = CInt((arrNames.GetUpperBound(0) - arrNames.GetLowerBound(0)) * rnd.NextDouble() + arrNames.GetLowerBound(0))
                         rowLocal(j) = arrNames(iRand)
                     Case ColumnTypeNames(6).ToString
-                        iRand = CInt((arrNames.GetUpperBound(0) - (arrNames.GetLowerBound(0) + 1)) * rnd.NextDouble() + arrNames.GetLowerBound(0))
+                        iRand = CInt((arrNames.GetUpperBound(0) - arrNames.GetLowerBound(0)) * rnd.NextDouble() + arrNames.GetLowerBound(0))
                         rowLocal(j) = arrNames(iRand)
                     Case ColumnTypeNames(7).ToString
                         ' This gives 0 to 100 inclusive.
@@ -454,10 +454,10 @@ done:
                         ' TrackBar range set in InitializeLayout.
                         rowLocal(j) = rnd.Next(0, 11)
                     Case ULTRA_DROPDOWN
-                        ' Same formula over arrStates: CInt(54 * r) gives an index from 0 to 54.
+                        ' Same formula over arrStates: CInt(55 * r) gives an index from 0 to 55.
                         ' Only the first two characters are stored, matching the "Inits"
                         ' ValueMember of uddStateList.
-                        iRand = CInt((arrStates.GetUpperBound(0) - (arrStates.GetLowerBound(0) + 1)) * rnd.NextDouble() + arrStates.GetLowerBound(0))
+                        iRand = CInt((arrStates.GetUpperBound(0) - arrStates.GetLowerBound(0)) * rnd.NextDouble() + arrStates.GetLowerBound(0))
                         rowLocal(j) = arrStates(iRand).Substring(0, 2)
                 End Select
             Next
@@ -820,6 +820,7 @@ done:
         If (Me.chkAutoFillToColumn.Checked = True) Then
             ' The current layout is saved before auto-fit is turned on, so turning it off can
             ' restore the previous column widths.
+            oldLayoutStream.SetLength(0)
             UltraGrid1.DisplayLayout.Save(oldLayoutStream)
             UltraGrid1.DisplayLayout.AutoFitStyle = Infragistics.Win.UltraWinGrid.AutoFitStyle.ResizeAllColumns
         Else
