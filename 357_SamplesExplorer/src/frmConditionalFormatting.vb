@@ -259,14 +259,15 @@ Public Class frmConditionalFormatting
 
     Private Sub ShowConditionalFormatDesigner(ByVal column As UltraGridColumn)
         ' The dialog is built from the column so it can start from that column's current rules.
-        Dim form As New Infragistics.Win.SupportDialogs.ConditionalFormatting.ConditionValueAppearanceForm(column)
-        Dim dialogResult As DialogResult = form.ShowDialog(Me)
+        Using form As New Infragistics.Win.SupportDialogs.ConditionalFormatting.ConditionValueAppearanceForm(column)
+            Dim dialogResult As DialogResult = form.ShowDialog(Me)
 
-        ' Only OK replaces the column's rules. Cancel leaves the existing ValueBasedAppearance in
-        ' place.
-        If dialogResult = System.Windows.Forms.DialogResult.OK Then
-            column.ValueBasedAppearance = form.ConditionValueAppearance
-        End If
+            ' Only OK replaces the column's rules. Cancel leaves the existing ValueBasedAppearance in
+            ' place.
+            If dialogResult = System.Windows.Forms.DialogResult.OK Then
+                column.ValueBasedAppearance = form.ConditionValueAppearance
+            End If
+        End Using
     End Sub
 
     Private Sub UpdateInfoLabel()
