@@ -53,10 +53,10 @@ Public Class frmCustomDrawing
         End If
 
 
-        Me.ShowDialog()
-
         Me.CancelButton = Me.btnTitle
         Me.MaximizeBox = True
+
+        Me.ShowDialog()
 
     End Sub
 
