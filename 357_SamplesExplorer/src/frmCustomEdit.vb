@@ -334,7 +334,9 @@ Public Class frmCustomEdit
             Me.gridCustomEdit.AlphaBlendMode = AlphaBlendMode.Disabled
 
             'get rid of image (no need to have it hanging around taking up memory)
+            Dim oldImage As Image = Me.gridCustomEdit.DisplayLayout.Appearance.ImageBackground
             Me.gridCustomEdit.DisplayLayout.Appearance.ImageBackground = Nothing
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
 
     End Sub
