@@ -22,10 +22,13 @@ Public Class frmEmptyMessage
 #Region "Private methods"
    Private Function GetImage(ByVal resourceName As String) As Image
       Dim asm As Type = GetType(frmEmptyMessage)
-      ' The resource name is resolved relative to this type's namespace. The stream is left open
-      ' because Image.FromStream needs it for as long as the image is in use.
-      Dim stm As IO.Stream = asm.Module.Assembly.GetManifestResourceStream(asm, resourceName)
-      Return Image.FromStream(stm)
+      ' The resource name is resolved relative to this type's namespace. The image is copied so
+      ' the stream can be closed here.
+      Using stm As IO.Stream = asm.Module.Assembly.GetManifestResourceStream(asm, resourceName)
+         Using img As Image = Image.FromStream(stm)
+            Return New Bitmap(img)
+         End Using
+      End Using
    End Function
 
    Private Sub frmEmptyMessage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -89,7 +92,8 @@ Public Class frmEmptyMessage
 
             'Sets Column Filter proerty such that all the rows are filtered out in the grid.
             Dim condition As New FilterCondition(FilterComparisionOperator.Equals, "(Blanks)")
-            ' Each time this case is selected, another condition is added to the first column.
+            ' Each time this case is selected, the first column gets this single condition.
+            ultraGrid1.DisplayLayout.Bands(0).ColumnFilters(0).FilterConditions.Clear()
             ultraGrid1.DisplayLayout.Bands(0).ColumnFilters(0).FilterConditions.Add(condition)
             Exit Select
       End Select
@@ -105,6 +109,7 @@ Public Class frmEmptyMessage
    Private Sub rdBtnDisplayAllRecords_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdBtnDisplayAllRecords.CheckedChanged
       dataSource = dataClass.GetCustomers
       ultraGrid1.DataSource = dataSource
+      ultraGrid1.DisplayLayout.Bands(0).ColumnFilters(0).FilterConditions.Clear()
    End Sub
    ''' <summary>
    ''' Setting the text in the combo handler raises this event too, which writes the resource text
@@ -126,15 +131,20 @@ Public Class frmEmptyMessage
    Private Sub chkDisplayImage_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDisplayImage.CheckedChanged
       Dim chkDisplayEmptyImage As Infragistics.Win.UltraWinEditors.UltraCheckEditor = CType(sender, Infragistics.Win.UltraWinEditors.UltraCheckEditor)
       If chkDisplayEmptyImage.Checked Then
-         ' Each message gets its own image instance. Setting it to Nothing removes the picture
+         ' The messages share one image instance. Setting it to Nothing removes the picture
          ' again.
-         ultraGrid1.DisplayLayout.NoDataSourceMessageAppearance.ImageBackground = Me.GetImage("green-abstract-background.jpg")
-         ultraGrid1.DisplayLayout.Override.NoRowsInDataSourceMessageAppearance.ImageBackground = Me.GetImage("green-abstract-background.jpg")
-         ultraGrid1.DisplayLayout.Override.NoVisibleRowsMessageAppearance.ImageBackground = Me.GetImage("green-abstract-background.jpg")
+         Dim img As Image = Me.GetImage("green-abstract-background.jpg")
+         ultraGrid1.DisplayLayout.NoDataSourceMessageAppearance.ImageBackground = img
+         ultraGrid1.DisplayLayout.Override.NoRowsInDataSourceMessageAppearance.ImageBackground = img
+         ultraGrid1.DisplayLayout.Override.NoVisibleRowsMessageAppearance.ImageBackground = img
       Else
+         Dim oldImage As Image = ultraGrid1.DisplayLayout.NoDataSourceMessageAppearance.ImageBackground
          ultraGrid1.DisplayLayout.NoDataSourceMessageAppearance.ImageBackground = Nothing
          ultraGrid1.DisplayLayout.Override.NoRowsInDataSourceMessageAppearance.ImageBackground = Nothing
          ultraGrid1.DisplayLayout.Override.NoVisibleRowsMessageAppearance.ImageBackground = Nothing
+         If oldImage IsNot Nothing Then
+            oldImage.Dispose()
+         End If
       End If
    End Sub
    Private Sub frmEmptyMessage_FormClosing(ByVal sender As System.Object, _
