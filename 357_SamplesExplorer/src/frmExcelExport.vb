@@ -35,8 +35,10 @@ Public Class frmExcelExport
         LoadFlightsData()
 
         'allow row summaries for presentation purposes only
-        Me.UltraGrid1.DisplayLayout.Bands(0).Columns(0).AllowRowSummaries = Infragistics.Win.UltraWinGrid.AllowRowSummaries.True
-        Me.UltraGrid1.DisplayLayout.Bands(0).Columns(1).AllowRowSummaries = Infragistics.Win.UltraWinGrid.AllowRowSummaries.True
+        If m_ADOFlights.DBExists = True Then
+            Me.UltraGrid1.DisplayLayout.Bands(0).Columns(0).AllowRowSummaries = Infragistics.Win.UltraWinGrid.AllowRowSummaries.True
+            Me.UltraGrid1.DisplayLayout.Bands(0).Columns(1).AllowRowSummaries = Infragistics.Win.UltraWinGrid.AllowRowSummaries.True
+        End If
 
         ' Default paths sit in the startup folder, and the user may edit them before exporting.
         Me.exportFileName.Text = Application.StartupPath & "\Test.xls"
@@ -157,9 +159,9 @@ Public Class frmExcelExport
             ' Any exception shows the same generic message and its details are discarded.
             Me.UltraGridExcelExporter1.Export(UltraGrid1, Me.exportFileName.Text)
             Dim elapsedTime As TimeSpan = DateTime.Now.Subtract(starttime)
-            ' Seconds and Milliseconds are components, not totals: an export of 65.25 s reports 5
-            ' and 250, and whole minutes are dropped.
-            MessageBox.Show(String.Format(My.Resources.Resources.frmExcelExport_ExportedRowsTime, totalRowNum, elapsedTime.Seconds, elapsedTime.Milliseconds) + ControlChars.CrLf + ControlChars.CrLf + My.Resources.Resources.frmExcelExport_File + Me.exportFileName.Text)
+            ' Whole seconds come from the truncated total, so minutes are kept: an export of 65.25 s
+            ' reports 65 and 250.
+            MessageBox.Show(String.Format(My.Resources.Resources.frmExcelExport_ExportedRowsTime, totalRowNum, CInt(Math.Truncate(elapsedTime.TotalSeconds)), elapsedTime.Milliseconds) + ControlChars.CrLf + ControlChars.CrLf + My.Resources.Resources.frmExcelExport_File + Me.exportFileName.Text)
         Catch
             MessageBox.Show(My.Resources.Resources.frmExcelExport_ErrorMessage, My.Resources.Resources.frmExcelExport_ErrorTitle)
         End Try
@@ -171,7 +173,7 @@ Public Class frmExcelExport
             ' This differs from the older-format handler only in the target path.
             Me.UltraGridExcelExporter1.Export(UltraGrid1, Me.exportFileNamexlsxFormat.Text)
             Dim elapsedTime As TimeSpan = DateTime.Now.Subtract(starttime)
-            MessageBox.Show(String.Format(My.Resources.Resources.frmExcelExport_ExportedRowsTime, totalRowNum, elapsedTime.Seconds, elapsedTime.Milliseconds) + ControlChars.CrLf + ControlChars.CrLf + My.Resources.Resources.frmExcelExport_File + Me.exportFileNamexlsxFormat.Text)
+            MessageBox.Show(String.Format(My.Resources.Resources.frmExcelExport_ExportedRowsTime, totalRowNum, CInt(Math.Truncate(elapsedTime.TotalSeconds)), elapsedTime.Milliseconds) + ControlChars.CrLf + ControlChars.CrLf + My.Resources.Resources.frmExcelExport_File + Me.exportFileNamexlsxFormat.Text)
         Catch
             MessageBox.Show(My.Resources.Resources.frmExcelExport_ErrorMessage, My.Resources.Resources.frmExcelExport_ErrorTitle)
         End Try
