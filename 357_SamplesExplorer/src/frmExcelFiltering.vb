@@ -4,8 +4,8 @@ Partial Public Class frmExcelFiltering
 
     ''' <summary>
     ''' Customer and Product are added without a type and so hold strings. The date strings are
-    ''' month/day/year and DateTime.Parse reads them with the current culture, so a day-first
-    ''' culture throws on "1/18/2011".
+    ''' month/day/year and DateTime.Parse reads them with the invariant culture, whatever the
+    ''' current culture is.
     ''' </summary>
     Private Function CreateData() As DataTable
         Dim dtData As New DataTable
@@ -13,6 +13,9 @@ Partial Public Class frmExcelFiltering
         dtData.Columns.Add("Customer")
         dtData.Columns.Add("Product")
         dtData.Columns.Add("Total", GetType(Decimal))
+
+        Dim previousCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
+        System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.InvariantCulture
 
         ' Values go in column order; the integer totals are stored in the Decimal column.
         dtData.Rows.Add(DateTime.Parse("1/1/2011"), "MegaMart", "Ice", 302)
@@ -72,6 +75,8 @@ Partial Public Class frmExcelFiltering
         dtData.Rows.Add(DateTime.Parse("4/24/2011"), "SuperMart", "Milk", 433)
         dtData.Rows.Add(DateTime.Parse("4/24/2011"), "MegaMart", "Cookies", 945)
         dtData.Rows.Add(DateTime.Parse("4/29/2011"), "MiniMart", "Ice", 122)
+
+        System.Threading.Thread.CurrentThread.CurrentCulture = previousCulture
 
         Return dtData
 
