@@ -175,12 +175,14 @@ Partial Public Class frmExcelStyleFiltering
 
                 'Keep grid sorted by UnitPrice...
                 currentColumnFilter.Column.Band.SortedColumns.Clear()
+                currentColumnFilter.Column.Band.SortedColumns.Add(currentColumnFilter.Column.Band.Columns(FieldName_UnitPrice), True)
             Case "LeastExpensive"
                 ' Keeps rows with a UnitPrice of 10 or less, 10 included.
                 currentColumnFilter.FilterConditions.Add(FilterComparisionOperator.LessThanOrEqualTo, UnitPrice_LeastExpensive)
 
                 'Keep grid sorted by UnitPrice...
                 currentColumnFilter.Column.Band.SortedColumns.Clear()
+                currentColumnFilter.Column.Band.SortedColumns.Add(currentColumnFilter.Column.Band.Columns(FieldName_UnitPrice), False)
             ' Inventory conditions read UnitsInStock and ReorderLevel from the row itself, not
             ' from the column they are added to.
             Case "Surplus"
@@ -341,7 +343,9 @@ Partial Public Class frmExcelStyleFiltering
     End Property
 
     Public Sub ShowMe(owner As Form) Implements ISamplesBase.ShowMe
-        InitializeUI()
+        If _nWindData Is Nothing Then
+            InitializeUI()
+        End If
 
         If owner IsNot Nothing Then
             Me.Owner = owner
