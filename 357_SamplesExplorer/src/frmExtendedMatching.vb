@@ -76,7 +76,9 @@ Public Class frmExtendedMatching
             gridSearch.AlphaBlendMode = Infragistics.Win.AlphaBlendMode.CopyWithAlpha
         Else
             gridSearch.AlphaBlendMode = Infragistics.Win.AlphaBlendMode.Disabled
+            Dim oldImage As Image = gridSearch.DisplayLayout.Appearance.ImageBackground
             gridSearch.DisplayLayout.Appearance.ImageBackground = Nothing
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
 
     End Sub
@@ -122,7 +124,7 @@ Public Class frmExtendedMatching
             ' Ctrl combinations are ignored so shortcuts never feed the search buffer.
             If e.Control = True Then
                 ' Do nothing
-            ElseIf e.KeyValue >= Keys.A And e.KeyValue <= 122 Then
+            ElseIf e.KeyValue >= Keys.A And e.KeyValue <= Keys.Z Then
 
                 If optMatchWord.Checked = True Then
                     ' In word mode, keystrokes pile up until the 750 ms timer ticks and runs one
