@@ -1,6 +1,7 @@
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinDataSource
 Imports System.Text
+Imports System.Text.RegularExpressions
 
 Namespace SamplesExplorer
 Public Class frmExternalFiltering
@@ -124,6 +125,8 @@ Public Class frmExternalFiltering
             ' Add the compare value in filterCondition to the underlying query   
             If "Text" = e.Column.Header.Caption Then
                 System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+                ' A new Text condition replaces the previous Text condition.
+                filterExpression = Regex.Replace(filterExpression, "^Text LIKE '(?:[^']|'')*%'( AND )?| AND Text LIKE '(?:[^']|'')*%'", "")
                 If filterExpression = "" Then
                     ' Conditions accumulate with AND, so filtering Text on B and then ID on 105
                     ' gives "Text LIKE 'B%' AND ID > 105". Single quotes are doubled to keep the
