@@ -219,6 +219,9 @@ Public Class frmFilterRow
         Get
             ' Returns the column stored as the data value of the selected item in
             ' LoadColumnsCombo.
+            If ultraComboEditorColumn.SelectedItem Is Nothing Then
+                Return Nothing
+            End If
             Return DirectCast(ultraComboEditorColumn.SelectedItem.DataValue, Infragistics.Win.UltraWinGrid.UltraGridColumn)
         End Get
     End Property
@@ -373,7 +376,9 @@ Public Class frmFilterRow
 
         Dim filterOperandStyle As Infragistics.Win.UltraWinGrid.FilterOperandStyle = CType(ultraComboEditorColumnFilterOperandStyle.Value, Infragistics.Win.UltraWinGrid.FilterOperandStyle)
         ' Applies only to the column chosen in the column combo, not to the whole layout override.
-        Me.SelectedColumn.FilterOperandStyle = filterOperandStyle
+        If Not Me.SelectedColumn Is Nothing Then
+            Me.SelectedColumn.FilterOperandStyle = filterOperandStyle
+        End If
 
     End Sub
 
@@ -381,7 +386,9 @@ Public Class frmFilterRow
         Handles ultraComboEditorColumnFilterEvaluationTrigger.ValueChanged
 
         Dim filterEvaluationTrigger As Infragistics.Win.UltraWinGrid.FilterEvaluationTrigger = CType(ultraComboEditorColumnFilterEvaluationTrigger.Value, Infragistics.Win.UltraWinGrid.FilterEvaluationTrigger)
-        Me.SelectedColumn.FilterEvaluationTrigger = filterEvaluationTrigger
+        If Not Me.SelectedColumn Is Nothing Then
+            Me.SelectedColumn.FilterEvaluationTrigger = filterEvaluationTrigger
+        End If
 
     End Sub
 
@@ -389,7 +396,9 @@ Public Class frmFilterRow
         Handles ultraComboEditorColumnFilterOperatorLocation.ValueChanged
 
         Dim filterOperatorLocation As Infragistics.Win.UltraWinGrid.FilterOperatorLocation = CType(ultraComboEditorColumnFilterOperatorLocation.Value, Infragistics.Win.UltraWinGrid.FilterOperatorLocation)
-        Me.SelectedColumn.FilterOperatorLocation = filterOperatorLocation
+        If Not Me.SelectedColumn Is Nothing Then
+            Me.SelectedColumn.FilterOperatorLocation = filterOperatorLocation
+        End If
 
     End Sub
 
@@ -397,7 +406,9 @@ Public Class frmFilterRow
         Handles ultraComboEditorColumnFilterOperatorDropDownItems.ValueChanged
 
         Dim filterOperatorDropDownItems As Infragistics.Win.UltraWinGrid.FilterOperatorDropDownItems = CType(ultraComboEditorColumnFilterOperatorDropDownItems.Value, Infragistics.Win.UltraWinGrid.FilterOperatorDropDownItems)
-        Me.SelectedColumn.FilterOperatorDropDownItems = filterOperatorDropDownItems
+        If Not Me.SelectedColumn Is Nothing Then
+            Me.SelectedColumn.FilterOperatorDropDownItems = filterOperatorDropDownItems
+        End If
 
     End Sub
 
@@ -405,7 +416,9 @@ Public Class frmFilterRow
         Handles ultraComboEditorColumnFilterOperatorDefaultValue.ValueChanged
 
         Dim filterOperatorDefaultValue As Infragistics.Win.UltraWinGrid.FilterOperatorDefaultValue = CType(ultraComboEditorColumnFilterOperatorDefaultValue.Value, Infragistics.Win.UltraWinGrid.FilterOperatorDefaultValue)
-        Me.SelectedColumn.FilterOperatorDefaultValue = filterOperatorDefaultValue
+        If Not Me.SelectedColumn Is Nothing Then
+            Me.SelectedColumn.FilterOperatorDefaultValue = filterOperatorDefaultValue
+        End If
 
     End Sub
 
