@@ -101,10 +101,14 @@ Private Sub chkEnableAlphaBlending_CheckedChanged(ByVal sender As Object, ByVal 
         gridTwo.AlphaBlendMode = AlphaBlendMode.Standard
     Else
         gridOne.AlphaBlendMode = AlphaBlendMode.Disabled
+        Dim imgOne As Image = gridOne.DisplayLayout.Appearance.ImageBackground
         gridOne.DisplayLayout.Appearance.ImageBackground = Nothing
+        If Not imgOne Is Nothing Then imgOne.Dispose()
 
         gridTwo.AlphaBlendMode = AlphaBlendMode.Disabled
+        Dim imgTwo As Image = gridTwo.DisplayLayout.Appearance.ImageBackground
         gridTwo.DisplayLayout.Appearance.ImageBackground = Nothing
+        If Not imgTwo Is Nothing AndAlso Not imgTwo Is imgOne Then imgTwo.Dispose()
     End If
 End Sub
 
