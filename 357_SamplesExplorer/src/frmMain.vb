@@ -77,8 +77,7 @@ Public Class frmMain
                 For Each sample As XmlNode In sampleNodeList
                     Dim sampleNode As New UltraTreeNode(CType(sample, XmlElement).GetAttribute("id"), CType(sample, XmlElement).GetAttribute("name"))
                     ' The tag holds the sample form's type name. Type.GetType needs it
-                    ' assembly-qualified unless the type lives in this assembly or mscorlib, but
-                    ' the reuse check below matches only a plain full name.
+                    ' assembly-qualified unless the type lives in this assembly or mscorlib.
                     sampleNode.Tag = (CType(sample, XmlElement).GetAttribute("type"))
                     categoryNode.Nodes.Add(sampleNode)
                 Next ' sample 
@@ -105,7 +104,7 @@ Public Class frmMain
                 For Each form As Form In Me.MdiChildren
                     ' One instance per sample type: an open form of the same type is brought
                     ' forward instead.
-                    If form.GetType.ToString = selectedNode.Tag.ToString Then
+                    If form.GetType Is Type.GetType(selectedNode.Tag.ToString, False) Then
                         form.Show()
                         form.Focus()
                         Return
