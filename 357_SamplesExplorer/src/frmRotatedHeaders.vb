@@ -72,6 +72,11 @@ Partial Public Class frmRotatedHeaders
 
         Me.LoadFlightsData()
 
+        ' The groups are built only once, and only when the child band exists.
+        If Me.ultraGrid1.DisplayLayout.Bands.Count < 2 OrElse Me.ultraGrid1.DisplayLayout.Bands(1).Groups.Count > 0 Then
+            Return
+        End If
+
         ' Create a second band level for the grid.
         Me.ultraGrid1.DisplayLayout.Bands(1).LevelCount = 2
 
