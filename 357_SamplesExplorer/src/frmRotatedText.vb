@@ -104,7 +104,9 @@ Public Class frmRotatedText
 
             ' Clear the background image of the grid
             '
+            Dim oldImage As Image = Me.gridRotatedHeaders.DisplayLayout.Appearance.ImageBackground
             Me.gridRotatedHeaders.DisplayLayout.Appearance.ImageBackground = Nothing
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
         End If
 
@@ -317,7 +319,7 @@ Public Class frmRotatedText
         '
         If (drawParams.Element.GetType Is GetType(Infragistics.Win.TextUIElement) And _
             drawParams.Element.Parent.GetType Is GetType(Infragistics.Win.UltraWinGrid.HeaderUIElement) And _
-            drawParams.DrawPhase = Infragistics.Win.DrawPhase.BeforeDrawImageBackground) Then
+            drawParams.DrawPhase = Infragistics.Win.DrawPhase.BeforeDrawForeground) Then
             ' Returning True cancels the grid's own drawing of a caption text element inside a
             ' header, so only the caption drawn for the header element below shows. Returning
             ' False here would paint the default caption on top of the rotated one.
@@ -364,6 +366,7 @@ Public Class frmRotatedText
         ' Diagonals draw one character at a time with the default format.
         Dim thisStringFormat As New StringFormat()
         If Me.optVertical.Checked Then
+            thisStringFormat.Dispose()
             thisStringFormat = New StringFormat(StringFormatFlags.DirectionVertical)
         End If
 
@@ -452,6 +455,7 @@ Public Class frmRotatedText
 
         textBrush.Dispose()
         textFont.Dispose()
+        thisStringFormat.Dispose()
 
         'Return false to let the control draw the rest of the element
         Return False
@@ -493,7 +497,8 @@ Public Class frmRotatedText
 
             If ch Is Nothing Then Return Nothing
 
-            ' The header and its caption text element are filtered at the same phase. The header
+            ' The header is filtered before its image background, and its caption text element
+            ' before its foreground. The header
             ' draws the caption, and the text element's default drawing is cancelled in
             ' DrawElement.
             Return Infragistics.Win.DrawPhase.BeforeDrawImageBackground
@@ -505,7 +510,7 @@ Public Class frmRotatedText
 
             ' Only text inside headers is filtered, so cell text keeps its default drawing.
             If (drawParams.Element.Parent.GetType Is GetType(Infragistics.Win.UltraWinGrid.HeaderUIElement)) Then
-                Return Infragistics.Win.DrawPhase.BeforeDrawImageBackground
+                Return Infragistics.Win.DrawPhase.BeforeDrawForeground
             Else
                 Return Nothing
             End If
