@@ -175,7 +175,9 @@ Public Class frmRowProperties
 
         Else
             Me.gridRowProperties.AlphaBlendMode = Infragistics.Win.AlphaBlendMode.Disabled
+            Dim oldImage As System.Drawing.Image = Me.gridRowProperties.DisplayLayout.Appearance.ImageBackground
             Me.gridRowProperties.DisplayLayout.Appearance.ImageBackground = Nothing
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
         End If
 
