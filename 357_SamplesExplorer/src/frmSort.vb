@@ -101,8 +101,11 @@ Public Class frmSort
     ''' Cancelling keeps the form from being disposed, so ShowMe can show the same instance again.
     ''' </summary>
     Private Sub frmSort_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-        e.Cancel = True
-        Me.Visible = False
+        Dim fe As System.Windows.Forms.FormClosingEventArgs = TryCast(e, System.Windows.Forms.FormClosingEventArgs)
+        If fe Is Nothing OrElse fe.CloseReason = System.Windows.Forms.CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Visible = False
+        End If
     End Sub
 End Class
 End Namespace
