@@ -226,6 +226,12 @@ Public Class frmSpecialEffects
     Private Sub cboCellEffect_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboCellEffect.SelectedIndexChanged
         If cboCellEffect.Text = "None" Then
             Timer1.Enabled = False
+            If gridSpecialEffects.ActiveCell IsNot Nothing Then
+                gridSpecialEffects.ActiveCell.Appearance.AlphaLevel = ALPHA_LEVEL
+                gridSpecialEffects.ActiveCell.Appearance.BackColorAlpha = Alpha.UseAlphaLevel
+                gridSpecialEffects.ActiveCell.Appearance.ForegroundAlpha = Alpha.UseAlphaLevel
+                gridSpecialEffects.Refresh()
+            End If
             Exit Sub
         End If
 
