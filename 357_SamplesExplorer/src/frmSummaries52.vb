@@ -193,7 +193,7 @@ Public Class frmSummaries52
         LoadSummaryDisplayAreaControl()
 
         ultraCheckEditorSingleBand.CheckedValue = e.Layout.ViewStyle = ViewStyle.SingleBand
-        ultraCheckEditorSeparator.CheckedValue = (SpecialRowSeparator.FixedRows And e.Layout.Override.SpecialRowSeparator) <> 0
+        ultraCheckEditorSeparator.CheckedValue = (SpecialRowSeparator.SummaryRow And e.Layout.Override.SpecialRowSeparator) <> 0
 
         ' Load the combos with their appropriate values
         LoadEnumCombo(ultraComboEditorGroupBySummaryDisplayStyle, GetType(GroupBySummaryDisplayStyle))
