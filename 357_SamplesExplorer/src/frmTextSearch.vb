@@ -70,7 +70,9 @@ Public Class frmTextSearch
             Me.gridSearch.AlphaBlendMode = Infragistics.Win.AlphaBlendMode.Standard
         Else
             Me.gridSearch.AlphaBlendMode = Infragistics.Win.AlphaBlendMode.Disabled
+            Dim oldImage As Image = Me.gridSearch.DisplayLayout.Appearance.ImageBackground
             Me.gridSearch.DisplayLayout.Appearance.ImageBackground = Nothing
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
 
@@ -138,6 +140,14 @@ Public Class frmTextSearch
         If oRow Is Nothing Then oRow = gridSearch.GetRow(ChildRow.First)
 
         If m_searchInfo.searchDirection = SearchDirectionEnum.Down Then
+            If gridSearch.ActiveRow Is Nothing AndAlso MatchText(oRow) Then
+                gridSearch.ActiveRow = oRow
+                If Not (m_oColumn Is Nothing) Then
+                    gridSearch.ActiveCell = oRow.Cells(m_oColumn.Key)
+                    gridSearch.PerformAction(UltraGridAction.EnterEditMode, False, False)
+                End If
+                Exit Sub
+            End If
 			' Each pass moves to the sibling before testing it, so the starting row is not tested
 			' here. The loop ends once GetSibling returns Nothing, which MatchText turns into
 			' False.
@@ -287,7 +297,7 @@ Public Class frmTextSearch
 
             ElseIf m_searchInfo.searchContent = SearchContentEnum.StartOfField Then
                 If userString.Length >= cellValue.Length Then
-                    If userString.Substring(0, cellValue.Length) = cellValue Then
+                    If userString = cellValue Then
                         Return True
                     Else
                         Return False
