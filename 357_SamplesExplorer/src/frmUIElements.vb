@@ -109,7 +109,11 @@ Public Class frmUIElements
 
         Else
             gridUIElements.AlphaBlendMode = AlphaBlendMode.Disabled
+            Dim oldImage As Image = gridUIElements.DisplayLayout.Appearance.ImageBackground
             gridUIElements.DisplayLayout.Appearance.ImageBackground = Nothing
+            If oldImage IsNot Nothing Then
+                oldImage.Dispose()
+            End If
         End If
 
     End Sub
