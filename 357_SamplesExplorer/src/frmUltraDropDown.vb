@@ -20,7 +20,9 @@ Public Class frmUltraDropDown
             Me.ultraGrid1.AlphaBlendMode = Infragistics.Win.AlphaBlendMode.Enabled
         Else
             Me.ultraGrid1.AlphaBlendMode = Infragistics.Win.AlphaBlendMode.Disabled
+            Dim oldImage As Image = Me.ultraGrid1.DisplayLayout.Appearance.ImageBackground
             Me.ultraGrid1.DisplayLayout.Appearance.ImageBackground = Nothing
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
 
@@ -169,6 +171,7 @@ Public Class frmUltraDropDown
             ' Repaints the whole row so the three cells set from code show at once.
             e.Cell.Row.GetUIElement.Invalidate(True)
         End If
+        Me.m_dropdownRow = Nothing
     End Sub
 
 
