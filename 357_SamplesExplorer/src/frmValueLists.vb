@@ -41,7 +41,7 @@ Public Class frmValueLists
         With e.Layout.Override
             ' Alpha levels run from 0 to 255, so 150 is about 59% opaque.
             .RowAppearance.AlphaLevel = 150
-            .RowAppearance.BackColorAlpha = Alpha.Opaque
+            .RowAppearance.BackColorAlpha = Alpha.UseAlphaLevel
             ' Alternate rows use the same appearance object as normal rows, so both look alike and
             ' allow the background through equally.
             .RowAlternateAppearance = .RowAppearance
@@ -51,7 +51,7 @@ Public Class frmValueLists
             ' Setup the header appearance to become
             ' somewhat transparent
             .HeaderAppearance.AlphaLevel = 150
-            .HeaderAppearance.BackColorAlpha = Alpha.Opaque
+            .HeaderAppearance.BackColorAlpha = Alpha.UseAlphaLevel
         End With
 
     End Sub
