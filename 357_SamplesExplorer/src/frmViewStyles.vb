@@ -296,6 +296,7 @@ Public Class frmViewStyles
 
                 With UltraGrid1.DisplayLayout.Appearance()
                     slash = clsSamplesPath.GraphicsPath
+                    Dim oldImage As System.Drawing.Image = .ImageBackground
                     ' The image is loaded only when the box is checked and a graphics path is
                     ' known; otherwise any image is cleared.
                     If chkBackground.Checked And slash.Length > 0 Then
@@ -304,6 +305,7 @@ Public Class frmViewStyles
                     Else
                         .ImageBackground = Nothing
                     End If
+                    If Not oldImage Is Nothing Then oldImage.Dispose()
                 End With
 
             Case "chkColors"
