@@ -147,6 +147,7 @@ Public Class frmWordExport
             messageinfo.Caption = "Error"
             messageinfo.TextFormatted = ex.Message.ToString()
             Me.UltraMessageBoxManager1.ShowMessageBox(messageinfo)
+            Return
         End Try
         System.Diagnostics.Process.Start(documentName)
     End Sub
