@@ -110,7 +110,11 @@ Public Class frmXSD
 	End Sub
 
 	Private Sub frmXSD_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles MyBase.Closing
-		' The form is only hidden and never closed, so ShowMe can show the same instance again.
+		' When the user closes it, the form is only hidden, so ShowMe can show the same instance again.
+		If TypeOf e Is System.Windows.Forms.FormClosingEventArgs AndAlso _
+		  CType(e, System.Windows.Forms.FormClosingEventArgs).CloseReason <> System.Windows.Forms.CloseReason.UserClosing Then
+			Return
+		End If
 		e.Cancel = True
 		Me.Visible = False
 	End Sub
