@@ -129,6 +129,7 @@ Public Class Form1
                 If IconForFile IsNot Nothing Then
                     ' Add that icon to the ImageList.
                     _imageList1.Images.Add(File.Extension, IconForFile)
+                    IconForFile.Dispose()
                 End If
             End If
             _imageList1.ImageSize = New Size(256, 256)
