@@ -174,16 +174,18 @@ Public Class OrderDetailsRenderer
             If (productsDS Is Nothing) Then
 
                 ' Create the dataset since it hasn't been done yet
-                productsDS = New Data.DataSet()
+                Dim ds As New Data.DataSet()
 
                 ' The data files are found in the parent of the startup directory
                 Dim root As DirectoryInfo = Directory.GetParent(Application.StartupPath)
 
                 ' Next, open up the Products XML information and read in the information to the
                 ' Products dataset.  The xml file provides all of the schema information.
-                Dim fileStream As New FileStream(root.FullName + "\Products.Xml", FileMode.Open, FileAccess.Read)
-                productsDS.ReadXml(fileStream)
-                fileStream.Close()
+                Using fileStream As New FileStream(root.FullName + "\Products.Xml", FileMode.Open, FileAccess.Read)
+                    ds.ReadXml(fileStream)
+                    fileStream.Close()
+                End Using
+                productsDS = ds
             End If
             Return productsDS
         End Get
@@ -482,7 +484,8 @@ Public Class OrderDetailsRendererUIElement
         Me.Owner.GetExtendedInfo(Me.OwnerContext, o)
         extendedNodeInfo = CType(o, DataRow())
 
-        If extendedNodeInfo Is Nothing Or extendedNodeInfo.GetLength(0) = 1 Then
+        If extendedNodeInfo Is Nothing OrElse extendedNodeInfo.GetLength(0) = 1 Then
+            pen.Dispose()
             Return
         Else
             ' Keep track of the current Y position
@@ -499,6 +502,7 @@ Public Class OrderDetailsRendererUIElement
                 ' Increment the Y for the next row.
                 currentY = currentY + 20
             Next
+            pen.Dispose()
 
             ' Last, let the base draw its foreground
             MyBase.DrawForeground(drawParams)
