@@ -360,17 +360,17 @@ Public Class CalendarInfoDialog
             Return
         End If
 
-        Dim fileStream As Stream
-        If load Then
-            ' Create a new FileStream for loading info from the schedule file
-            fileStream = New FileStream(fileName, FileMode.Open, FileAccess.Read, FileShare.Read)
-        Else
-            ' Create a new FileStream for saving info to the data file
-            fileStream = New FileStream(fileName, FileMode.Create, FileAccess.Write, FileShare.None)
-        End If
-
+        Dim fileStream As Stream = Nothing
         Dim exMessage As String = Nothing
         Try
+            If load Then
+                ' Create a new FileStream for loading info from the schedule file
+                fileStream = New FileStream(fileName, FileMode.Open, FileAccess.Read, FileShare.Read)
+            Else
+                ' Create a new FileStream for saving info to the data file
+                fileStream = New FileStream(fileName, FileMode.Create, FileAccess.Write, FileShare.None)
+            End If
+
             If load Then
                 ' Calendar info and look are read from one stream in the same order Save writes
                 ' them, so the two orders must stay matched.
@@ -388,8 +388,10 @@ Public Class CalendarInfoDialog
         Finally
             ' The stream is closed before the message box is shown, so the file is not held open
             ' while the user reads the error.
-            fileStream.Flush()
-            fileStream.Close()
+            If Not (fileStream Is Nothing) Then
+                fileStream.Flush()
+                fileStream.Close()
+            End If
         End Try
 
         If Not (exMessage Is Nothing) Then
@@ -619,6 +621,7 @@ Public Class CalendarInfoDialog
                 Dim testDay As Date = firstDayOfWeek.AddDays(i)
                 If Me.ultraCalendarInfo1.DaysOfWeek.Item(testDay.DayOfWeek).IsWorkDay Then
                     Me.ultraCalendarInfo1.ActiveDay = Me.ultraCalendarInfo1.GetDay(testDay, True)
+                    Exit For
                 End If
             Next
         End If
