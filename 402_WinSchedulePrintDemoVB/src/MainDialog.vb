@@ -72,8 +72,10 @@ Public Class MainDialog
         Utilities.InitializeOutlookSplitterColor(Me.Controls)
 
         lblMyCalendars.BackColor = Infragistics.Win.Office2003Colors.TearawayStrip
-        Utilities.InitializeOutlookHeaderLabel(DirectCast(ActiveMdiChild, CalendarInfoDialog).HeaderLabel, _
-         Me.expNavigator.Groups("Calendar"))
+        If ActiveMdiChild IsNot Nothing Then
+            Utilities.InitializeOutlookHeaderLabel(DirectCast(ActiveMdiChild, CalendarInfoDialog).HeaderLabel, _
+             Me.expNavigator.Groups("Calendar"))
+        End If
     End Sub
 
     Protected Overrides Sub OnSystemColorsChanged(ByVal e As System.EventArgs)
