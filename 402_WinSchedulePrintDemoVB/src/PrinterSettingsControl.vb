@@ -29,7 +29,7 @@ Partial Public Class PrinterSettingsControl
             If (_pageSettings IsNot Nothing) Then
                 _pageSettings.PrinterSettings = value
             Else
-                _pageSettings = _printerSettings.DefaultPageSettings
+                _pageSettings = Me.PrinterSettings.DefaultPageSettings
             End If
 
             Me.RefreshUI()
@@ -148,7 +148,7 @@ Partial Public Class PrinterSettingsControl
     End Sub
 
     ''' <summary>
-    ''' True only inside InitializeSelection.
+    ''' True inside InitializeSelection and while the paper source list is cleared.
     ''' </summary>
     Private isInitializing As Boolean = False
     ' initializes combo/tree list items for printersettings
@@ -194,7 +194,9 @@ Partial Public Class PrinterSettingsControl
         ' -------------------------------------------------
         ' add PaperSource items
         ' -------------------------------------------------
+        Me.isInitializing = True
         cboPaperSource.Items.Clear()
+        Me.isInitializing = False
         For Each source As PaperSource In currentPrinterSettings.PaperSources
             ' The PaperSource object is the item's value, which cboPaperSource_ValueChanged casts
             ' straight back.
@@ -380,8 +382,8 @@ Partial Public Class PrinterSettingsControl
         'Margins
         Dim marginsLeft As Integer = Convert.ToInt32(Decimal.Multiply(Decimal.Divide(PageSettings.Margins.Left, maxSize), r.Width))
         Dim marginsRight As Integer = Convert.ToInt32(Decimal.Multiply(Decimal.Divide(PageSettings.Margins.Right, maxSize), r.Width))
-        Dim marginsTop As Integer = Convert.ToInt32(Decimal.Multiply(Decimal.Divide(PageSettings.Margins.Top, maxSize), r.Width))
-        Dim marginsBottom As Integer = Convert.ToInt32(Decimal.Multiply(Decimal.Divide(PageSettings.Margins.Bottom, maxSize), r.Width))
+        Dim marginsTop As Integer = Convert.ToInt32(Decimal.Multiply(Decimal.Divide(PageSettings.Margins.Top, maxSize), r.Height))
+        Dim marginsBottom As Integer = Convert.ToInt32(Decimal.Multiply(Decimal.Divide(PageSettings.Margins.Bottom, maxSize), r.Height))
 
 
         ' Rectangle is a structure, so changing this copy leaves rPage as drawn.
