@@ -213,8 +213,8 @@ Public Class Utilities
 		Finally
 			If stream IsNot Nothing Then
 				stream.Close()
-				store.Close()
 			End If
+			store.Close()
 		End Try
 	End Sub
 
@@ -235,8 +235,8 @@ Public Class Utilities
 		Finally
 			If stream IsNot Nothing Then
 				stream.Close()
-				store.Close()
 			End If
+			store.Close()
 		End Try
 	End Sub
 
