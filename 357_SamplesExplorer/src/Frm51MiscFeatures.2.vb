@@ -83,6 +83,7 @@ Partial Public Class frm51MiscFeatures
     ''' tabs are reused the next time ShowMe is called.
     ''' </summary>
     Private Sub Frm51MiscFeatures_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         e.Cancel = True
 
         Me.Visible = False

@@ -103,6 +103,7 @@ Partial Public Class frm52MiscFeatures
     ''' grid data, layouts and option lists still in place.
     ''' </summary>
     Private Sub frm52MiscFeatures_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         e.Cancel = True
         Me.Visible = False
     End Sub

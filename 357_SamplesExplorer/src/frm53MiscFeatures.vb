@@ -45,6 +45,7 @@ Public Class frm53MiscFeatures
     ''' again.
     ''' </summary>
     Private Sub frm53MiscFeatures_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         e.Cancel = True
         Me.Visible = False
     End Sub

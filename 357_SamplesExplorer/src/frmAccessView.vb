@@ -108,6 +108,7 @@ Public Class frmAccessView
 	End Sub
 
 	Private Sub FrmAddRow_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+		If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
 
 		' Closing only hides the form, so the same instance can be shown again through ShowMe.
 		e.Cancel = True

@@ -70,6 +70,7 @@ Public Class frmAddRow
     End Sub
 
     Private Sub FrmAddRow_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         ' Closing is cancelled and the form only hidden, so this instance survives for the next
         ' ShowMe call. The close box therefore never disposes it.
         e.Cancel = True

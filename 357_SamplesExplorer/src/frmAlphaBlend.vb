@@ -238,6 +238,7 @@ Public Class frmAlphaBlend
 	''' through ShowMe.
 	''' </summary>
 	Private Sub frmAlphaBlend_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+		If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
 
 		e.Cancel = True
 		Me.Visible = False

@@ -515,6 +515,7 @@ Public Class frmAppearances
     End Sub
 
     Private Sub frmAppearances_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         ' Cancelling the close and hiding keeps the form reusable through ShowMe, and the
         ' m_frmLoaded flag stops the tree and data from being loaded twice.
         e.Cancel = True

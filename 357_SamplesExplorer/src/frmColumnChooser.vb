@@ -71,6 +71,7 @@ Public Class frmColumnChooser
     End Sub
 
     Private Sub FrmColumnChooser_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         ' Instead of closing the form, we simply hide it so it can be reshown 
         ' much faster next time the user clicks on the menu item.
         e.Cancel = True

@@ -357,6 +357,7 @@ Public Class frmColumnSizing
 
     'make the window invisible when the user presses the x in the top right corner.
     Private Sub frmColumnSizing_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         ' Closing only hides the form, so the same instance can be shown again through ShowMe.
         e.Cancel = True
         Me.Visible = False

@@ -837,6 +837,7 @@ done:
     ''' a later ShowMe.
     ''' </summary>
     Private Sub frmColumnStyles_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         e.Cancel = True
         Me.Visible = False
     End Sub

@@ -77,6 +77,7 @@ Public Class frmConditionalFormatting
     End Sub
 
     Private Sub FrmCutCopyPaste_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         ' Closing is cancelled and the form is only hidden, so the same instance survives and
         ' ShowMe can show it again.
         e.Cancel = True

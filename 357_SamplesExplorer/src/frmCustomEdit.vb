@@ -424,6 +424,7 @@ Public Class frmCustomEdit
     End Sub
 
     Private Sub frmCustomEdit_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         ' Closing is cancelled and the form hidden, so the same instance can be shown again
         ' through ShowMe with its state kept.
         e.Cancel = True

@@ -65,6 +65,7 @@ Public Class frmCutCopyPaste
     ''' shown again through ShowMe; closing never disposes it.
     ''' </summary>
     Private Sub FrmCutCopyPaste_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         e.Cancel = True
         Me.Visible = False
     End Sub

@@ -100,6 +100,7 @@ Public Class frmDataErrorInfo
     End Sub
 
     Private Sub FrmDataErrorInfo_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         ' Closing is cancelled and the form hidden so ShowMe can reuse this instance with its data
         ' and settings intact.
         e.Cancel = True

@@ -78,6 +78,7 @@ Partial Public Class frmEmptyRows
     End Sub
 
     Private Sub FrmEmptyRows_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         ' Closing is cancelled and the form only hidden, so the same instance survives for later
         ' ShowMe calls and its grid settings persist between showings.
         e.Cancel = True

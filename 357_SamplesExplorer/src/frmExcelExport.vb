@@ -196,6 +196,7 @@ Public Class frmExcelExport
 #End Region
 
     Private Sub frmExcelExport_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         ' Closing is cancelled and the form only hidden, so the same instance is shown again by
         ' ShowMe and a user close never disposes it.
         e.Cancel = True

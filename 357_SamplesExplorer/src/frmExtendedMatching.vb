@@ -264,6 +264,7 @@ ContinueSearch:
     End Sub
 
     Private Sub frmExtendedMatching_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         ' Closing only hides the form, so ShowMe can display the same instance again.
         e.Cancel = True
         Me.Visible = False

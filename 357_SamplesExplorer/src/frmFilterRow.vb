@@ -87,6 +87,7 @@ Public Class frmFilterRow
     ''' </summary>
     Private Sub FrmFilterRow_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) _
         Handles Me.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
 
         ' Cancel closing the form.
         '

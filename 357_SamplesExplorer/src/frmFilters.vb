@@ -90,6 +90,7 @@ Public Class frmFilters
     ''' again. Clearing arrowsShown lets every tip appear once more on the next showing.
     ''' </summary>
     Private Sub frmFilters_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         e.Cancel = True
         Me.Visible = False
         arrowsShown.Clear()

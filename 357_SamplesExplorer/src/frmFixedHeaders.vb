@@ -72,6 +72,7 @@ Public Class frmFixedHeaders
     ''' again with its grid state intact. Closing from the title bar never disposes the form.
     ''' </summary>
     Private Sub FrmFixedHeaders_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles MyBase.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         e.Cancel = True
         Visible = False
     End Sub

@@ -96,6 +96,7 @@ Partial Public Class frmFixedRows
     End Sub
 
     Private Sub FrmFixedRows_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         ' make the form invisible instead of closing it
         ' this will cause the form to open much quicker after the FirstLoad..
         e.Cancel = True

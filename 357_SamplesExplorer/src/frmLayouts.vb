@@ -277,6 +277,7 @@ End Sub
 #End Region
 
 Private Sub frmLayouts_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
     ' cancel the close since we are just hiding the form
     e.Cancel = True
 

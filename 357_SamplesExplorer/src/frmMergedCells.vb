@@ -74,6 +74,7 @@ Public Class frmMergedCells
     ''' again later with its grid state intact.
     ''' </summary>
     Private Sub FrmMergedCells_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         e.Cancel = True
         Me.Visible = False
     End Sub

@@ -75,6 +75,7 @@ Public Class frmPrintDemo
     End Sub 'gridPrintDemo_InitializeRow
 
     Private Sub frmPrintDemo_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
 
         ' cancel the close and simply hide the form (non-modal forms needs to be alive to serve events)
         e.Cancel = True

@@ -594,6 +594,7 @@ Public Class frmRotatedText
 	ByVal sender As Object, _
 	ByVal e As System.ComponentModel.CancelEventArgs) _
 	Handles MyBase.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
 
         ' Cancel the close event to prevent this from closing
         ' since we're going to use it again -- instead we will

@@ -445,6 +445,7 @@ Public Class frmRowProperties
 #End Region
 
     Private Sub frmRowProperties_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
 
         ' Cancelling the close keeps the form and its grid state alive for the next ShowMe call.
         ' Only HideMe and this handler take it off screen.

@@ -260,6 +260,7 @@ Public Class frmSpecialEffects
     End Sub
 
     Private Sub frmSpecialEffects_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         ' Cancelling keeps the instance alive so ShowMe can show it again.
         e.Cancel = True
         HideMe()

@@ -93,6 +93,7 @@ Public Class frmSummaries52
     ''' the current appearance picker stay alive.
     ''' </summary>
     Private Sub FrmSummaries52_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
 
         e.Cancel = True
         Me.Visible = False

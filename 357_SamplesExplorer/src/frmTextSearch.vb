@@ -410,6 +410,7 @@ Public Class frmTextSearch
     End Sub
 
     Private Sub frmTextSearch_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         ' Closing is cancelled and the form is hidden, so this instance can be shown again through
         ' ShowMe.
         e.Cancel = True

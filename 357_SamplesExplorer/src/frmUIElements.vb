@@ -524,6 +524,7 @@ Public Class frmUIElements
     ''' highlighting state, is reused by the next ShowMe.
     ''' </summary>
     Private Sub frmUIElements_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         ' Will cancel the closing and just hide the form.
         e.Cancel = True
         Me.Visible = False

@@ -51,6 +51,7 @@ Public Class frmUltraDataSource1
 	End Property
 
 	Private Sub FrmUltraDataSource1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+		If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
 		'Do not dispose, just hide the form
 		e.Cancel = True
 		Me.Visible = False

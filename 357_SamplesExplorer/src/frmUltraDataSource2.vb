@@ -50,6 +50,7 @@ Public Class frmUltraDataSource2
 	End Property
 
 	Private Sub FrmUltraDataSource2_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+		If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
 		'Do not dispose, just hide the form
 		e.Cancel = True
 		Me.Visible = False

@@ -176,6 +176,7 @@ Public Class frmUltraDropDown
 
 
     Private Sub frmUltraDropDown_Closing(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         ' Cancelling the close and hiding instead keeps this instance alive, so ShowMe can show it
         ' again with its grid state intact.
         e.Cancel = True

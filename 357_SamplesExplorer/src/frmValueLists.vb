@@ -285,6 +285,7 @@ Public Class frmValueLists
 
 
     Private Sub frmValueLists_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         ' Cancelling the close and hiding instead keeps this instance alive, so the explorer can
         ' show it again through ShowMe with its grid state intact.
         e.Cancel = True

@@ -489,6 +489,7 @@ Public Class frmViewStyles
     End Sub
 
     Private Sub frmViewStyles_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        If TypeOf e Is FormClosingEventArgs AndAlso CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Return
         ' The close is cancelled and the form only hidden, so the same instance can be shown again
         ' through ShowMe.
         e.Cancel = True
