@@ -62,6 +62,7 @@ Public Class Form1
         _windowInfo.PinButtonVisible = True
         _windowInfo.Text = My.Resources.WindowInfo_StartTime & _appointment.StartDateTime.ToLongDateString() & " " & _appointment.StartDateTime.ToShortTimeString() & ControlChars.Lf & My.Resources.WindowInfo_Location & _appointment.Location
 
+        RemoveHandler UltraCalendarInfo1.BeforeDisplayReminderDialog, AddressOf UltraCalendarInfo1BeforeDisplayReminderDialog
         AddHandler UltraCalendarInfo1.BeforeDisplayReminderDialog, AddressOf UltraCalendarInfo1BeforeDisplayReminderDialog
 
     End Sub
