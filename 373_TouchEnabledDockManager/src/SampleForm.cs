@@ -195,6 +195,7 @@ namespace TouchEnabledDockManager
                         // Images are keyed by extension, so every .log file shows the icon taken
                         // from the first .log file met.
                         _imageList1.Images.Add(file.Extension, newIcon);
+                        newIcon.Dispose();
                     }
                 }
 
