@@ -195,6 +195,7 @@ Public Class TouchForm
                 If icon IsNot Nothing Then
                     ' Add the icon to the ImageList, using the extension as the key
                     _imageList1.Images.Add(file.Extension, icon)
+                    icon.Dispose()
                 End If
             End If
 
