@@ -206,11 +206,11 @@ namespace EmbeddableEditors
 				if(this.productsDS == null)
 				{
 					// Create and fill-in the DataSet.
-					this.productsDS = new DataSet();
+					DataSet ds = new DataSet();
 
-					FileStream fs = new FileStream(Directory.GetParent(Application.StartupPath).FullName + @"\Products.Xml", FileMode.Open, FileAccess.Read);
-					this.productsDS.ReadXml(fs);
-					fs.Close();
+					using(FileStream fs = new FileStream(Directory.GetParent(Application.StartupPath).FullName + @"\Products.Xml", FileMode.Open, FileAccess.Read))
+						ds.ReadXml(fs);
+					this.productsDS = ds;
 
 				}
 				return productsDS;
