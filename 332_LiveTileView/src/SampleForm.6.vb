@@ -161,21 +161,21 @@ Partial Public Class SampleForm
                 tileLargeSmallImagesAndTextList01.Image1.AllResolutions.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList01.Image1.Scale100Percent.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList01.Image1.Scale140Percent.Image = GetImage("Small_Tile_02_56x56")
-                tileLargeSmallImagesAndTextList01.Image1.Scale180Percent.Image = GetImage("Small_Tile_02_60x60")
+                tileLargeSmallImagesAndTextList01.Image1.Scale180Percent.Image = GetImage("Small_Tile_02_72x72")
                 tileLargeSmallImagesAndTextList01.Image1.Scale80Percent.Image = GetImage("Small_Tile_02_32x32")
 
                 ' Same set as Image1.
                 tileLargeSmallImagesAndTextList01.Image2.AllResolutions.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList01.Image2.Scale100Percent.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList01.Image2.Scale140Percent.Image = GetImage("Small_Tile_02_56x56")
-                tileLargeSmallImagesAndTextList01.Image2.Scale180Percent.Image = GetImage("Small_Tile_02_60x60")
+                tileLargeSmallImagesAndTextList01.Image2.Scale180Percent.Image = GetImage("Small_Tile_02_72x72")
                 tileLargeSmallImagesAndTextList01.Image2.Scale80Percent.Image = GetImage("Small_Tile_02_32x32")
 
                 ' Same set as Image1.
                 tileLargeSmallImagesAndTextList01.Image3.AllResolutions.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList01.Image3.Scale100Percent.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList01.Image3.Scale140Percent.Image = GetImage("Small_Tile_02_56x56")
-                tileLargeSmallImagesAndTextList01.Image3.Scale180Percent.Image = GetImage("Small_Tile_02_60x60")
+                tileLargeSmallImagesAndTextList01.Image3.Scale180Percent.Image = GetImage("Small_Tile_02_72x72")
                 tileLargeSmallImagesAndTextList01.Image3.Scale80Percent.Image = GetImage("Small_Tile_02_32x32")
 
                 ' assign the TileLargeContent to the item.Content
@@ -191,19 +191,19 @@ Partial Public Class SampleForm
                 tileLargeSmallImagesAndTextList02.Image1.AllResolutions.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList02.Image1.Scale100Percent.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList02.Image1.Scale140Percent.Image = GetImage("Small_Tile_02_56x56")
-                tileLargeSmallImagesAndTextList02.Image1.Scale180Percent.Image = GetImage("Small_Tile_02_60x60")
+                tileLargeSmallImagesAndTextList02.Image1.Scale180Percent.Image = GetImage("Small_Tile_02_72x72")
                 tileLargeSmallImagesAndTextList02.Image1.Scale80Percent.Image = GetImage("Small_Tile_02_32x32")
 
                 tileLargeSmallImagesAndTextList02.Image2.AllResolutions.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList02.Image2.Scale100Percent.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList02.Image2.Scale140Percent.Image = GetImage("Small_Tile_02_56x56")
-                tileLargeSmallImagesAndTextList02.Image2.Scale180Percent.Image = GetImage("Small_Tile_02_60x60")
+                tileLargeSmallImagesAndTextList02.Image2.Scale180Percent.Image = GetImage("Small_Tile_02_72x72")
                 tileLargeSmallImagesAndTextList02.Image2.Scale80Percent.Image = GetImage("Small_Tile_02_32x32")
 
                 tileLargeSmallImagesAndTextList02.Image3.AllResolutions.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList02.Image3.Scale100Percent.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList02.Image3.Scale140Percent.Image = GetImage("Small_Tile_02_56x56")
-                tileLargeSmallImagesAndTextList02.Image3.Scale180Percent.Image = GetImage("Small_Tile_02_60x60")
+                tileLargeSmallImagesAndTextList02.Image3.Scale180Percent.Image = GetImage("Small_Tile_02_72x72")
                 tileLargeSmallImagesAndTextList02.Image3.Scale80Percent.Image = GetImage("Small_Tile_02_32x32")
 
                 ' assign the TileLargeContent to the item.Content
@@ -219,19 +219,19 @@ Partial Public Class SampleForm
                 tileLargeSmallImagesAndTextList03.Image1.AllResolutions.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList03.Image1.Scale100Percent.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList03.Image1.Scale140Percent.Image = GetImage("Small_Tile_02_56x56")
-                tileLargeSmallImagesAndTextList03.Image1.Scale180Percent.Image = GetImage("Small_Tile_02_60x60")
+                tileLargeSmallImagesAndTextList03.Image1.Scale180Percent.Image = GetImage("Small_Tile_02_72x72")
                 tileLargeSmallImagesAndTextList03.Image1.Scale80Percent.Image = GetImage("Small_Tile_02_32x32")
 
                 tileLargeSmallImagesAndTextList03.Image2.AllResolutions.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList03.Image2.Scale100Percent.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList03.Image2.Scale140Percent.Image = GetImage("Small_Tile_02_56x56")
-                tileLargeSmallImagesAndTextList03.Image2.Scale180Percent.Image = GetImage("Small_Tile_02_60x60")
+                tileLargeSmallImagesAndTextList03.Image2.Scale180Percent.Image = GetImage("Small_Tile_02_72x72")
                 tileLargeSmallImagesAndTextList03.Image2.Scale80Percent.Image = GetImage("Small_Tile_02_32x32")
 
                 tileLargeSmallImagesAndTextList03.Image3.AllResolutions.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList03.Image3.Scale100Percent.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList03.Image3.Scale140Percent.Image = GetImage("Small_Tile_02_56x56")
-                tileLargeSmallImagesAndTextList03.Image3.Scale180Percent.Image = GetImage("Small_Tile_02_60x60")
+                tileLargeSmallImagesAndTextList03.Image3.Scale180Percent.Image = GetImage("Small_Tile_02_72x72")
                 tileLargeSmallImagesAndTextList03.Image3.Scale80Percent.Image = GetImage("Small_Tile_02_32x32")
 
                 ' assign the TileLargeContent to the item.Content
@@ -247,19 +247,19 @@ Partial Public Class SampleForm
                 tileLargeSmallImagesAndTextList04.Image1.AllResolutions.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList04.Image1.Scale100Percent.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList04.Image1.Scale140Percent.Image = GetImage("Small_Tile_02_56x56")
-                tileLargeSmallImagesAndTextList04.Image1.Scale180Percent.Image = GetImage("Small_Tile_02_60x60")
+                tileLargeSmallImagesAndTextList04.Image1.Scale180Percent.Image = GetImage("Small_Tile_02_72x72")
                 tileLargeSmallImagesAndTextList04.Image1.Scale80Percent.Image = GetImage("Small_Tile_02_32x32")
 
                 tileLargeSmallImagesAndTextList04.Image2.AllResolutions.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList04.Image2.Scale100Percent.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList04.Image2.Scale140Percent.Image = GetImage("Small_Tile_02_56x56")
-                tileLargeSmallImagesAndTextList04.Image2.Scale180Percent.Image = GetImage("Small_Tile_02_60x60")
+                tileLargeSmallImagesAndTextList04.Image2.Scale180Percent.Image = GetImage("Small_Tile_02_72x72")
                 tileLargeSmallImagesAndTextList04.Image2.Scale80Percent.Image = GetImage("Small_Tile_02_32x32")
 
                 tileLargeSmallImagesAndTextList04.Image3.AllResolutions.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList04.Image3.Scale100Percent.Image = GetImage("Small_Tile_02_40x40")
                 tileLargeSmallImagesAndTextList04.Image3.Scale140Percent.Image = GetImage("Small_Tile_02_56x56")
-                tileLargeSmallImagesAndTextList04.Image3.Scale180Percent.Image = GetImage("Small_Tile_02_60x60")
+                tileLargeSmallImagesAndTextList04.Image3.Scale180Percent.Image = GetImage("Small_Tile_02_72x72")
                 tileLargeSmallImagesAndTextList04.Image3.Scale80Percent.Image = GetImage("Small_Tile_02_32x32")
 
                 ' assign the TileLargeContent to the item.Content
