@@ -222,7 +222,7 @@ Partial Public Class Form1
                 'Scale 140 %
                 tileImage.Image1.Scale140Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
                 'Scale 180 %
-                tileImage.Image1.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                tileImage.Image1.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 'Scale 80 %
                 tileImage.Image1.Scale80Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
@@ -237,7 +237,7 @@ Partial Public Class Form1
                 'Scale 140 %
                 tileImage.Image2.Scale140Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
                 'Scale 180 %
-                tileImage.Image2.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                tileImage.Image2.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 'Scale 80 %
                 tileImage.Image2.Scale80Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
@@ -252,7 +252,7 @@ Partial Public Class Form1
                 'Scale 140 %
                 tileImage.Image3.Scale140Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
                 'Scale 180 %
-                tileImage.Image3.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                tileImage.Image3.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 'Scale 80 %
                 tileImage.Image3.Scale80Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
@@ -277,7 +277,7 @@ Partial Public Class Form1
                 'Scale 140 %
                 tileImage.Image1.Scale140Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
                 'Scale 180 %
-                tileImage.Image1.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                tileImage.Image1.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 'Scale 80 %
                 tileImage.Image1.Scale80Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
@@ -292,7 +292,7 @@ Partial Public Class Form1
                 'Scale 140 %
                 tileImage.Image2.Scale140Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
                 'Scale 180 %
-                tileImage.Image2.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                tileImage.Image2.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 'Scale 80 %
                 tileImage.Image2.Scale80Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
@@ -307,7 +307,7 @@ Partial Public Class Form1
                 'Scale 140 %
                 tileImage.Image3.Scale140Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
                 'Scale 180 %
-                tileImage.Image3.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                tileImage.Image3.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 'Scale 80 %
                 tileImage.Image3.Scale80Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
@@ -329,7 +329,7 @@ Partial Public Class Form1
                 'Scale 140 %
                 tileImage.Image1.Scale140Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
                 'Scale 180 %
-                tileImage.Image1.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                tileImage.Image1.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 'Scale 80 %
                 tileImage.Image1.Scale80Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
@@ -344,7 +344,7 @@ Partial Public Class Form1
                 'Scale 140 %
                 tileImage.Image2.Scale140Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
                 'Scale 180 %
-                tileImage.Image2.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                tileImage.Image2.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 'Scale 80 %
                 tileImage.Image2.Scale80Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
@@ -359,7 +359,7 @@ Partial Public Class Form1
                 'Scale 140 %
                 tileImage.Image3.Scale140Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
                 'Scale 180 %
-                tileImage.Image3.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                tileImage.Image3.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 'Scale 80 %
                 tileImage.Image3.Scale80Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
@@ -381,7 +381,7 @@ Partial Public Class Form1
                 'Scale 140 %
                 tileImage.Image1.Scale140Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
                 'Scale 180 %
-                tileImage.Image1.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                tileImage.Image1.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 'Scale 80 %
                 tileImage.Image1.Scale80Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
@@ -396,7 +396,7 @@ Partial Public Class Form1
                 'Scale 140 %
                 tileImage.Image2.Scale140Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
                 'Scale 180 %
-                tileImage.Image2.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                tileImage.Image2.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 'Scale 80 %
                 tileImage.Image2.Scale80Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
@@ -411,7 +411,7 @@ Partial Public Class Form1
                 'Scale 140 %
                 tileImage.Image3.Scale140Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
                 'Scale 180 %
-                tileImage.Image3.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                tileImage.Image3.Scale180Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 'Scale 80 %
                 tileImage.Image3.Scale80Percent.Image = New Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
