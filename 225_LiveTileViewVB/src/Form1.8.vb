@@ -263,19 +263,19 @@ Partial Public Class Form1
                 CType(_tile.Image1, MultiResolutionTileImageSet).AllResolutions.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image1.Scale100Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image1.Scale140Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
-                _tile.Image1.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                _tile.Image1.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 _tile.Image1.Scale80Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
                 CType(_tile.Image2, MultiResolutionTileImageSet).AllResolutions.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image2.Scale100Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image2.Scale140Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
-                _tile.Image2.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                _tile.Image2.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 _tile.Image2.Scale80Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
                 CType(_tile.Image3, MultiResolutionTileImageSet).AllResolutions.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image3.Scale100Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image3.Scale140Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
-                _tile.Image3.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                _tile.Image3.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 _tile.Image3.Scale80Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
                 liveTile.Content = _tile
@@ -287,19 +287,19 @@ Partial Public Class Form1
                 CType(_tile.Image1, MultiResolutionTileImageSet).AllResolutions.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image1.Scale100Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image1.Scale140Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
-                _tile.Image1.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                _tile.Image1.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 _tile.Image1.Scale80Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
                 CType(_tile.Image2, MultiResolutionTileImageSet).AllResolutions.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image2.Scale100Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image2.Scale140Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
-                _tile.Image2.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                _tile.Image2.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 _tile.Image2.Scale80Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
                 CType(_tile.Image3, MultiResolutionTileImageSet).AllResolutions.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image3.Scale100Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image3.Scale140Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
-                _tile.Image3.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                _tile.Image3.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 _tile.Image3.Scale80Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
                 liveTile.Content = _tile
@@ -311,19 +311,19 @@ Partial Public Class Form1
                 CType(_tile.Image1, MultiResolutionTileImageSet).AllResolutions.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image1.Scale100Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image1.Scale140Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
-                _tile.Image1.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                _tile.Image1.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 _tile.Image1.Scale80Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
                 CType(_tile.Image2, MultiResolutionTileImageSet).AllResolutions.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image2.Scale100Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image2.Scale140Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
-                _tile.Image2.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                _tile.Image2.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 _tile.Image2.Scale80Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
                 CType(_tile.Image3, MultiResolutionTileImageSet).AllResolutions.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image3.Scale100Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image3.Scale140Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
-                _tile.Image3.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                _tile.Image3.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 _tile.Image3.Scale80Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
                 liveTile.Content = _tile
@@ -335,19 +335,19 @@ Partial Public Class Form1
                 CType(_tile.Image1, MultiResolutionTileImageSet).AllResolutions.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image1.Scale100Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image1.Scale140Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
-                _tile.Image1.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                _tile.Image1.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 _tile.Image1.Scale80Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
                 CType(_tile.Image2, MultiResolutionTileImageSet).AllResolutions.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image2.Scale100Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image2.Scale140Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
-                _tile.Image2.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                _tile.Image2.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 _tile.Image2.Scale80Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
                 CType(_tile.Image3, MultiResolutionTileImageSet).AllResolutions.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image3.Scale100Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_40x40.png")
                 _tile.Image3.Scale140Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_56x56.png")
-                _tile.Image3.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_60x60.png")
+                _tile.Image3.Scale180Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_72x72.png")
                 _tile.Image3.Scale80Percent.Image = New System.Drawing.Bitmap("..\..\..\Images\Small_Tile_02_32x32.png")
 
                 liveTile.Content = _tile
