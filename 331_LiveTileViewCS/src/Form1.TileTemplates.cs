@@ -639,7 +639,7 @@ namespace LiveTileViewCS
                     //Scale 140 %
                     tileImage.Image1.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
                     //Scale 180 %
-                    tileImage.Image1.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    tileImage.Image1.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     //Scale 80 %
                     tileImage.Image1.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
@@ -654,7 +654,7 @@ namespace LiveTileViewCS
                     //Scale 140 %
                     tileImage.Image2.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
                     //Scale 180 %
-                    tileImage.Image2.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    tileImage.Image2.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     //Scale 80 %
                     tileImage.Image2.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
@@ -669,7 +669,7 @@ namespace LiveTileViewCS
                     //Scale 140 %
                     tileImage.Image3.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
                     //Scale 180 %
-                    tileImage.Image3.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    tileImage.Image3.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     //Scale 80 %
                     tileImage.Image3.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
@@ -697,7 +697,7 @@ namespace LiveTileViewCS
                     //Scale 140 %
                     tileImage.Image1.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
                     //Scale 180 %
-                    tileImage.Image1.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    tileImage.Image1.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     //Scale 80 %
                     tileImage.Image1.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
@@ -712,7 +712,7 @@ namespace LiveTileViewCS
                     //Scale 140 %
                     tileImage.Image2.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
                     //Scale 180 %
-                    tileImage.Image2.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    tileImage.Image2.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     //Scale 80 %
                     tileImage.Image2.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
@@ -727,7 +727,7 @@ namespace LiveTileViewCS
                     //Scale 140 %
                     tileImage.Image3.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
                     //Scale 180 %
-                    tileImage.Image3.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    tileImage.Image3.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     //Scale 80 %
                     tileImage.Image3.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
@@ -752,7 +752,7 @@ namespace LiveTileViewCS
                     //Scale 140 %
                     tileImage.Image1.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
                     //Scale 180 %
-                    tileImage.Image1.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    tileImage.Image1.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     //Scale 80 %
                     tileImage.Image1.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
@@ -767,7 +767,7 @@ namespace LiveTileViewCS
                     //Scale 140 %
                     tileImage.Image2.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
                     //Scale 180 %
-                    tileImage.Image2.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    tileImage.Image2.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     //Scale 80 %
                     tileImage.Image2.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
@@ -782,7 +782,7 @@ namespace LiveTileViewCS
                     //Scale 140 %
                     tileImage.Image3.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
                     //Scale 180 %
-                    tileImage.Image3.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    tileImage.Image3.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     //Scale 80 %
                     tileImage.Image3.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
@@ -807,7 +807,7 @@ namespace LiveTileViewCS
                     //Scale 140 %
                     tileImage.Image1.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
                     //Scale 180 %
-                    tileImage.Image1.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    tileImage.Image1.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     //Scale 80 %
                     tileImage.Image1.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
@@ -822,7 +822,7 @@ namespace LiveTileViewCS
                     //Scale 140 %
                     tileImage.Image2.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
                     //Scale 180 %
-                    tileImage.Image2.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    tileImage.Image2.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     //Scale 80 %
                     tileImage.Image2.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
@@ -837,7 +837,7 @@ namespace LiveTileViewCS
                     //Scale 140 %
                     tileImage.Image3.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
                     //Scale 180 %
-                    tileImage.Image3.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    tileImage.Image3.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     //Scale 80 %
                     tileImage.Image3.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
@@ -1578,19 +1578,19 @@ namespace LiveTileViewCS
                     ((MultiResolutionTileImageSet)_tile.Image1).AllResolutions.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image1.Scale100Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image1.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
-                    _tile.Image1.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    _tile.Image1.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     _tile.Image1.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
                     ((MultiResolutionTileImageSet)_tile.Image2).AllResolutions.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image2.Scale100Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image2.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
-                    _tile.Image2.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    _tile.Image2.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     _tile.Image2.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
                     ((MultiResolutionTileImageSet)_tile.Image3).AllResolutions.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image3.Scale100Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image3.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
-                    _tile.Image3.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    _tile.Image3.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     _tile.Image3.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
                     liveTile.Content = _tile;
@@ -1605,19 +1605,19 @@ namespace LiveTileViewCS
                     ((MultiResolutionTileImageSet)_tile.Image1).AllResolutions.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image1.Scale100Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image1.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
-                    _tile.Image1.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    _tile.Image1.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     _tile.Image1.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
                     ((MultiResolutionTileImageSet)_tile.Image2).AllResolutions.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image2.Scale100Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image2.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
-                    _tile.Image2.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    _tile.Image2.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     _tile.Image2.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
                     ((MultiResolutionTileImageSet)_tile.Image3).AllResolutions.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image3.Scale100Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image3.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
-                    _tile.Image3.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    _tile.Image3.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     _tile.Image3.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
                     liveTile.Content = _tile;
@@ -1632,19 +1632,19 @@ namespace LiveTileViewCS
                     ((MultiResolutionTileImageSet)_tile.Image1).AllResolutions.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image1.Scale100Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image1.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
-                    _tile.Image1.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    _tile.Image1.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     _tile.Image1.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
                     ((MultiResolutionTileImageSet)_tile.Image2).AllResolutions.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image2.Scale100Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image2.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
-                    _tile.Image2.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    _tile.Image2.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     _tile.Image2.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
                     ((MultiResolutionTileImageSet)_tile.Image3).AllResolutions.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image3.Scale100Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image3.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
-                    _tile.Image3.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    _tile.Image3.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     _tile.Image3.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
                     liveTile.Content = _tile;
@@ -1659,19 +1659,19 @@ namespace LiveTileViewCS
                     ((MultiResolutionTileImageSet)_tile.Image1).AllResolutions.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image1.Scale100Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image1.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
-                    _tile.Image1.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    _tile.Image1.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     _tile.Image1.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
                     ((MultiResolutionTileImageSet)_tile.Image2).AllResolutions.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image2.Scale100Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image2.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
-                    _tile.Image2.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    _tile.Image2.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     _tile.Image2.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
                     ((MultiResolutionTileImageSet)_tile.Image3).AllResolutions.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image3.Scale100Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_40x40.png");
                     _tile.Image3.Scale140Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_56x56.png");
-                    _tile.Image3.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_60x60.png");
+                    _tile.Image3.Scale180Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_72x72.png");
                     _tile.Image3.Scale80Percent.Image = new Bitmap(@"..\..\..\Images\Small_Tile_02_32x32.png");
     
                     liveTile.Content = _tile;
