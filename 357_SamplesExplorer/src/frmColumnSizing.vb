@@ -135,7 +135,9 @@ Public Class frmColumnSizing
             Me.gridColumnSizing.AlphaBlendMode = Infragistics.Win.AlphaBlendMode.Optimized
         Else
             Me.gridColumnSizing.AlphaBlendMode = Infragistics.Win.AlphaBlendMode.Disabled
+            Dim oldImage As Image = gridColumnSizing.DisplayLayout.Appearance.ImageBackground
             gridColumnSizing.DisplayLayout.Appearance.ImageBackground = Nothing
+            If Not oldImage Is Nothing Then oldImage.Dispose()
 
         End If
     End Sub
