@@ -367,8 +367,12 @@ Public Class frmAccessView
 		Else
 			Me.gridAccessViewInner.AlphaBlendMode = Infragistics.Win.AlphaBlendMode.Disabled
 			Me.gridAccessViewOuter.AlphaBlendMode = Infragistics.Win.AlphaBlendMode.Disabled
+			Dim oldGridAccessViewInnerImage As Image = gridAccessViewInner.DisplayLayout.Appearance.ImageBackground
 			gridAccessViewInner.DisplayLayout.Appearance.ImageBackground = Nothing
+			If Not oldGridAccessViewInnerImage Is Nothing Then oldGridAccessViewInnerImage.Dispose()
+			Dim oldGridAccessViewOuterImage As Image = gridAccessViewOuter.DisplayLayout.Appearance.ImageBackground
 			gridAccessViewOuter.DisplayLayout.Appearance.ImageBackground = Nothing
+			If Not oldGridAccessViewOuterImage Is Nothing Then oldGridAccessViewOuterImage.Dispose()
 
 		End If
 

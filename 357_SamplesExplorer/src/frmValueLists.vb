@@ -131,7 +131,9 @@ Public Class frmValueLists
         Else
             Me.gridValueLists.DisplayLayout.Override.CellAppearance.BackColorAlpha = Infragistics.Win.Alpha.Transparent
             Me.gridValueLists.AlphaBlendMode = Infragistics.Win.AlphaBlendMode.Disabled
+            Dim oldGridValueListsImage As Image = Me.gridValueLists.DisplayLayout.Appearance.ImageBackground
             Me.gridValueLists.DisplayLayout.Appearance.ImageBackground = Nothing
+            If Not oldGridValueListsImage Is Nothing Then oldGridValueListsImage.Dispose()
         End If
     End Sub
 
