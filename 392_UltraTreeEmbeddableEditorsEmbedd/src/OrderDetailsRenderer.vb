@@ -183,7 +183,6 @@ Public Class OrderDetailsRenderer
                 ' Products dataset.  The xml file provides all of the schema information.
                 Using fileStream As New FileStream(root.FullName + "\Products.Xml", FileMode.Open, FileAccess.Read)
                     ds.ReadXml(fileStream)
-                    fileStream.Close()
                 End Using
                 productsDS = ds
             End If
