@@ -143,7 +143,7 @@ namespace InfragisticsWinSamples006.Tests
         }
 
         [Fact]
-        public void Issue228ANoteFromBillsAlert_IsAddedOnceForBill()
+        public void ANoteFromBillsAlert_IsAddedOnceForBill()
         {
             UltraDesktopAlert alert = this.AlertOf("Bill");
             UltraDesktopAlertWindowInfo window = OpenWindows(alert).Single();

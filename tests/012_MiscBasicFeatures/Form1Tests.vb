@@ -195,7 +195,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub Issue230ControlContainerStyle_WithAllGroupsRemoved()
+    Public Sub ControlContainerStyle_WithAllGroupsRemoved()
         For i = 1 To 5
             Click("cmdRemoveGroup")
         Next

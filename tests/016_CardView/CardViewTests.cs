@@ -91,7 +91,7 @@ namespace CardView.Tests
         }
 
         [Fact]
-        public void Issue228UncheckingTheCheckedBandBox_ShowsTheOtherBandAsCards()
+        public void UncheckingTheCheckedBandBox_ShowsTheOtherBandAsCards()
         {
             this.Find<UltraCheckEditor>("chkBand0").Checked = false;
 

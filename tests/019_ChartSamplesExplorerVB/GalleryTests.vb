@@ -44,7 +44,7 @@ Public Class GalleryTests
 
     ''' <summary>Hovering frees the font it replaces, and never the form's own font that the captions share.</summary>
     <Fact>
-    Public Sub Issue230HoverFreesTheReplacedFont()
+    Public Sub HoverFreesTheReplacedFont()
         Dim gallery As Form = Show(New TwoDAreaGallery())
         Try
             Dim first = Find(Of Label)(gallery, "label1")

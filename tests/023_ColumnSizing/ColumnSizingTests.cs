@@ -169,7 +169,7 @@ namespace ColumnSizing.Tests
         }
 
         [Fact]
-        public void Issue228TypingANameNoLibraryHas_InTheStyleLibraryCombo_KeepsTheLibrary()
+        public void TypingANameNoLibraryHas_InTheStyleLibraryCombo_KeepsTheLibrary()
         {
             UltraComboEditor combo = this.Find<UltraComboEditor>("cmbAppStyleLibrary");
             combo.Text = "Windows";

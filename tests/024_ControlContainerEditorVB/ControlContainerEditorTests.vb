@@ -279,7 +279,7 @@ Public Class HostedControlsTests
     End Sub
 
     <Fact>
-    Public Sub Issue230NumberControl_UpFromEmpty()
+    Public Sub NumberControl_UpFromEmpty()
         Using control As New NumberControl()
             control.Value = Nothing
             DirectCast(control.Controls.Find("btnUp", True).Single(), Button).PerformClick()
@@ -288,7 +288,7 @@ Public Class HostedControlsTests
     End Sub
 
     <Fact>
-    Public Sub Issue230DateTimeControl_KeepsTheGivenDate()
+    Public Sub DateTimeControl_KeepsTheGivenDate()
         Using control As New DateTimeUC()
             Dim value = New Date(2009, 5, 21, 9, 15, 30).AddMilliseconds(500)
             control.Date = value

@@ -70,7 +70,7 @@ namespace Infragistics030.Tests
         }
 
         [Fact]
-        public void Issue228VisualCue_WithADurationUnderTenMilliseconds_Shows()
+        public void VisualCue_WithADurationUnderTenMilliseconds_Shows()
         {
             VisualCueForm cue = new VisualCueForm(ArrowOrientation.Left, new Point(300, 300), Color.Red, 5);
             cue.Show();

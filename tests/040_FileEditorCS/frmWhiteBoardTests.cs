@@ -193,7 +193,7 @@ namespace File_Editor_CS.Tests
         }
 
         [Fact]
-        public void Issue228WideningWhileShorter_KeepsTheDrawingBelow()
+        public void WideningWhileShorter_KeepsTheDrawingBelow()
         {
             Size size = this.board.ClientSize;
             int y = this.board.PictureBox1.Height - 10;

@@ -21,7 +21,7 @@ namespace Infragistics.Samples.Tests
         }
 
         [Fact]
-        public void Issue228Averages_AreTheMeanOfHighAndLow()
+        public void Averages_AreTheMeanOfHighAndLow()
         {
             foreach (WeatherDataItem day in new WeatherData())
                 Assert.Equal((day.temperatureHigh + day.temperatureLow) / 2, day.averageTemperature);

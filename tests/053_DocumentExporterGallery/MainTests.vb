@@ -355,7 +355,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub Issue230ConvertersFromAnotherFolder()
+    Public Sub ConvertersFromAnotherFolder()
         Dim elsewhere As String = Path.Combine(_fixture.WorkingFolder, "elsewhere", "deeper")
         Directory.CreateDirectory(elsewhere)
         Dim old As String = Environment.CurrentDirectory

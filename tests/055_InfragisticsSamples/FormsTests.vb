@@ -157,7 +157,7 @@ Public Class FormsTests
     End Sub
 
     <Fact>
-    Public Sub Issue230WhiteBoardSaveWithoutExtension()
+    Public Sub WhiteBoardSaveWithoutExtension()
         Dim file As String = Path.Combine(Path.GetTempPath(), "ht055-board-noext")
         IO.File.Delete(file)
         Dim main As New MainForm()

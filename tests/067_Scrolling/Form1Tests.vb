@@ -54,7 +54,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub Issue230ScrollToLastRowWithNoRows()
+    Public Sub ScrollToLastRowWithNoRows()
         Dim form As New Form1()
         Try
             form.Show()

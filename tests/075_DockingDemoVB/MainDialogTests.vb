@@ -166,7 +166,7 @@ Public Class MainDialogTests
             dialog.menuItemLoadLayout.PerformClick()
             Assert.True(Pane("Class View").Closed)
             Assert.Equal(WindowStyle.Office2003, Manager.WindowStyle)
-            ' Issue 230: the error is shown, not dropped.
+            ' The error is shown, not dropped.
             Assert.Single(shown)
         Finally
             RemoveHandler Application.Idle, answer
@@ -176,7 +176,7 @@ Public Class MainDialogTests
     End Sub
 
     <Fact>
-    Public Sub Issue230SaveLayoutOverALongerFile()
+    Public Sub SaveLayoutOverALongerFile()
         Dim file = Path.Combine(Path.GetTempPath(), "ha_075_long_" & Guid.NewGuid().ToString("N") & ".xml")
         IO.File.WriteAllText(file, New String("x"c, 200000))
         Dim answer = AnswerFileDialog(file)

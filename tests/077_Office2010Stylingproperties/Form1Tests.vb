@@ -152,7 +152,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub Issue230ListItemsHaveOneKeyEach()
+    Public Sub ListItemsHaveOneKeyEach()
         Using form As New Form1()
             form.Show()
             Assert.Equal("Value 5", form.UltraListView1.Items(4).Key)

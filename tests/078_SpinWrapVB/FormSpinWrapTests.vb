@@ -115,7 +115,7 @@ Public Class FormSpinWrapTests
         Using form As New FormSpinWrap()
             form.Show()
             Dim combo = form.ultraCalendarCombo1
-            ' A date with its time of day (the form starts at Date.Now) still reaches the last day before it wraps (issue 149).
+            ' A date with its time of day (the form starts at Date.Now) still reaches the last day before it wraps.
             combo.Value = New Date(2050, 8, 14, 14, 30, 0)
             Dim upArrow = combo.Controls.Cast(Of Control)().Single()
             Dim press = upArrow.GetType().GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)

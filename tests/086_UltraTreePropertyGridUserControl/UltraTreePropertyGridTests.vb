@@ -162,7 +162,7 @@ Public Class UltraTreePropertyGridTests
     End Sub
 
     <Fact>
-    Public Sub Issue230ClickingAPropertyNode_ShowsItsNameAndDescription()
+    Public Sub ClickingAPropertyNode_ShowsItsNameAndDescription()
         grid.SelectedObject = New Car()
         ClickTool("Categorized")
         Dim tree = grid.ultraTree1

@@ -166,7 +166,7 @@ Public Class UltraTrackBarFormTests
     End Sub
 
     <Fact>
-    Public Sub Issue230ScaleStepFromAHighOnesDigit_LandsOnTheNextTen()
+    Public Sub ScaleStepFromAHighOnesDigit_LandsOnTheNextTen()
         Using form As New UltraTrackBarForm()
             form.Show()
             Dim scale = F(Of UltraTrackBar)(form, "utbScale")

@@ -138,7 +138,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub Issue230Load_TakesTheStepAndDelayFromTheirControls()
+    Public Sub Load_TakesTheStepAndDelayFromTheirControls()
         Run(Sub(form)
                 Assert.Equal(110 - CInt(form.numericUpDownSpeed.Value), form.timerAutoRun.Interval)
                 Assert.Equal(CInt(form.numericUpDownStep.Value), form.ultraProgressBarHorizontal.Step)

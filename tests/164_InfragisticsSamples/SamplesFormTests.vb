@@ -88,7 +88,7 @@ Public Class SamplesFormTests
     End Sub
 
     <Fact>
-    Public Sub Issue230LeavingTheGroupManagerWithAllowAllUp_ChecksTheFirstOfEachBox()
+    Public Sub LeavingTheGroupManagerWithAllowAllUp_ChecksTheFirstOfEachBox()
         Run(Sub(form)
                 Dim manager = Find(Of UltraCheckEditor)(form, "chkGroupManager")
                 manager.Checked = True

@@ -150,7 +150,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub Issue230SpellingSuggestion_ReplacesTheWordAndKeepsTheFormatting()
+    Public Sub SpellingSuggestion_ReplacesTheWordAndKeepsTheFormatting()
         Run(Sub(main, doc, board)
                 doc.RichTextBox1.Text = "a teh cat"
                 doc.RichTextBox1.Select(6, 3)
@@ -164,7 +164,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub Issue230SaveThatFails_KeepsAskingForAFileName()
+    Public Sub SaveThatFails_KeepsAskingForAFileName()
         Run(Sub(main, doc, board)
                 doc.Text = "Document1"
                 Dim save = GetType(frmRTFDocument).GetMethod("Save", BindingFlags.NonPublic Or BindingFlags.Instance)

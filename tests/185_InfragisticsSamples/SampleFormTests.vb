@@ -101,9 +101,9 @@ Public Class SampleFormTests
         Assert.Throws(Of NullReferenceException)(Function() New LinkedListData().DateRange)
     End Sub
 
-    ' Issue 230: a view bound through INotifyCollectionChanged hears of an added point.
+    ' A view bound through INotifyCollectionChanged hears of an added point.
     <Fact>
-    Public Sub Issue230EnumerableDataNotifiesThroughItsInterface()
+    Public Sub EnumerableDataNotifiesThroughItsInterface()
         Dim data As New EnumerableData()
         Dim raised As Integer = 0
         AddHandler DirectCast(data, System.Collections.Specialized.INotifyCollectionChanged).CollectionChanged, Sub(s, e) raised += 1

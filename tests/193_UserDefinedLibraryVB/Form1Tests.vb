@@ -68,9 +68,9 @@ Public Class Form1Tests
         Assert.Equal(UltraCalcErrorCode.Num, bad.ToErrorValue().Code)
     End Sub
 
-    ' Issue 230: 30 items taken 15 at a time fits easily, though 30!/15! overflows a Long.
+    ' 30 items taken 15 at a time fits easily, though 30!/15! overflows a Long.
     <Fact>
-    Public Sub Issue230CombinOfThirtyTakenFifteen()
+    Public Sub CombinOfThirtyTakenFifteen()
         Assert.Equal(155117520.0, Evaluate(New Function_Combin(), 30, 15).ToDouble())
     End Sub
 

@@ -215,9 +215,9 @@ Public Class GanttViewPrintDemoTests
         End Try
     End Sub
 
-    ' Issue 230: the appearance combo lists its three appearances once each.
+    ' The appearance combo lists its three appearances once each.
     <Fact>
-    Public Sub Issue230AppearanceComboListsEachAppearanceOnce()
+    Public Sub AppearanceComboListsEachAppearanceOnce()
         Dim form = Shown()
         Try
             Assert.Equal(3, Part(Of UltraComboEditor)(form, "cmbLegendAppearances").Items.Count)

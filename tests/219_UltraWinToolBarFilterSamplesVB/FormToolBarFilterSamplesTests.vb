@@ -100,9 +100,9 @@ Public Class FormToolBarFilterSamplesTests
         Assert.Null(DrawSample.ToolBarsManager.DrawFilter)
     End Sub
 
-    ' Issue 230: a draw filter cleared by a draw tab switch shows its check box unchecked.
+    ' A draw filter cleared by a draw tab switch shows its check box unchecked.
     <Fact>
-    Public Sub Issue230DrawTabSwitchUnchecksTheClearedFilter()
+    Public Sub DrawTabSwitchUnchecksTheClearedFilter()
         WaitForInitialCue()
         Part(Of CheckBox)(form, "checkBoxToolSeparatorDrawFilter").Checked = True
         SelectTab("tabControlDraw", "drawLogo")

@@ -28,7 +28,7 @@ Public Class MultiFolderTests
             GetType(Control).GetMethod("OnDragDrop", flags).Invoke(list, {New DragEventArgs(data, 0, 0, 0, DragDropEffects.Link, DragDropEffects.Link)})
             Dim headings = list.UIElement.ChildElements.Cast(Of UIElement)().OfType(Of UltraListViewGroupUIElement)()
             Assert.Equal({"one", "two"}, headings.Select(Function(h) h.Group.Key.Substring(root.FullName.Length + 1)).ToArray())
-            ' Issue 230: each heading counts its own folder's files only.
+            ' Each heading counts its own folder's files only.
             Assert.StartsWith("two (1 ", list.Groups(Path.Combine(root.FullName, "two")).Text)
         Finally
             form.Close()

@@ -161,7 +161,7 @@ Public Class Form1Tests
         Try
             form.Show()
             Dim grid = Find(Of DataGridView)(form, "dataGridView1")
-            ' The option set shows its item's text too, but is edited by its options (Issue115ProgressOptionSetTests).
+            ' The option set shows its item's text too, but is edited by its options (ProgressOptionSetTests).
             grid.Rows(0).Cells("UltraOptionSetEditorColumn").Value = 0
             Assert.Equal("A", grid.Rows(0).Cells("UltraOptionSetEditorColumn").FormattedValue)
             Dim cell = grid.Rows(0).Cells("UltraGridComboColumn")

@@ -160,7 +160,7 @@ Public Class FrmMortgageCalculatorTests
     End Sub
 
     <Fact>
-    Public Sub Issue230ScheduleAfterPrincipalEdit_SaysToCalculateAgain()
+    Public Sub ScheduleAfterPrincipalEdit_SaysToCalculateAgain()
         Dim form As New frmMortgageCalculator()
         Dim boxes As Integer = 0
         Dim timer As New Timer() With {.Interval = 100}

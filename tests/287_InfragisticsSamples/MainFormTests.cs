@@ -213,7 +213,7 @@ public class MainFormTests
 	}
 
 	[Fact]
-	public void Issue228ClosingWithADocumentOpen_ReopensItAtTheNextStart()
+	public void ClosingWithADocumentOpen_ReopensItAtTheNextStart()
 	{
 		string file = Path.Combine(Path.GetTempPath(), "hi287-reopen.rtf");
 		using (RichTextBox box = new RichTextBox { Text = "Again" })

@@ -83,7 +83,7 @@ namespace Infragistics.Extension.Tests
         }
 
         [Fact]
-        public void Issue228GetDoubleReadsPointDecimalsInAnyCulture()
+        public void GetDoubleReadsPointDecimalsInAnyCulture()
         {
             var culture = System.Threading.Thread.CurrentThread.CurrentCulture;
             System.Threading.Thread.CurrentThread.CurrentCulture = new System.Globalization.CultureInfo("de-DE");

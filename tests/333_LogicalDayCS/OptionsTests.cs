@@ -48,7 +48,7 @@ namespace LogicalDayCS.Tests
         }
 
         [Fact]
-        public void Issue228LaunchDialog_StartsWithOkDisabled()
+        public void LaunchDialog_StartsWithOkDisabled()
         {
             bool okEnabled = true;
             Func<frmOptions> shown = CloseWhenShown<frmOptions>(f => { okEnabled = Field<Button>(f, "cmdOk").Enabled; f.Close(); });

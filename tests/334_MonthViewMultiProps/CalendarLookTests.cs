@@ -76,7 +76,7 @@ public class CalendarLookTests
 		}
 	}
 
-	// Issue 117, item 6: alternate months show only with the box ticked, counted from the current month (the next month alternates, this one doesn't).
+	// Alternate months show only with the box ticked, counted from the current month (the next month alternates, this one doesn't).
 	[Fact]
 	public void AlternateMonths_ShowOnlyWhenTicked_AndTheMonthAfterThisOneAlternates()
 	{

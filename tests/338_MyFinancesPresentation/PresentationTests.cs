@@ -265,7 +265,7 @@ namespace MyFinances.Tests
         }
 
         [Fact]
-        public void Issue228PlaceholderMessageFillsOnlyTheAreaBelowTheDivider()
+        public void PlaceholderMessageFillsOnlyTheAreaBelowTheDivider()
         {
             using (PlaceholderView view = new PlaceholderView { Size = new Size(300, 200) })
             {

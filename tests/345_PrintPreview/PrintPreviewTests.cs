@@ -152,7 +152,7 @@ namespace PrintPreview.Tests
         }
 
         [Fact]
-        public void Issue228PrintedPagesHaveTheTitleAsHeader()
+        public void PrintedPagesHaveTheTitleAsHeader()
         {
             Run(form =>
             {

@@ -169,7 +169,7 @@ public class Form1Tests : IDisposable
     }
 
     [Fact]
-    public void Issue228FontSizeGaugeFollowsTheSelectedText()
+    public void FontSizeGaugeFollowsTheSelectedText()
     {
         Editor.SelectAll();
         Editor.SelectionFont = new Font(Editor.Font.FontFamily, 20f);

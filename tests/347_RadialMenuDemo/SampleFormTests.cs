@@ -131,7 +131,7 @@ public class SampleFormTests : IDisposable
     }
 
     [Fact]
-    public void Issue228SelectingSizedText_MovesTheGaugeToItsSize()
+    public void SelectingSizedText_MovesTheGaugeToItsSize()
     {
         Editor.SelectAll();
         Editor.SelectionFont = new Font(Editor.SelectionFont.FontFamily, 16.5f);

@@ -69,7 +69,7 @@ namespace RecurrenceDialog2003_CS.Tests
         }
 
         [Fact]
-        public void Issue228RemovingTheRecurrenceFromAnOccurrence_EndsTheSeries()
+        public void RemovingTheRecurrenceFromAnOccurrence_EndsTheSeries()
         {
             frmMain form = new frmMain();
             try

@@ -173,7 +173,7 @@ public class MainDialogTests : IDisposable
     }
 
     [Fact]
-    public void Issue228TypedTextInTheQatCombo_LeavesTheLocation()
+    public void TypedTextInTheQatCombo_LeavesTheLocation()
     {
         QuickAccessToolbarLocation before = Manager.Ribbon.QuickAccessToolbar.Location;
         Field<UltraComboEditor>("cboQatPosition").Text = "Somewhere";

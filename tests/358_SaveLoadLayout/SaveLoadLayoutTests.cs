@@ -149,7 +149,7 @@ public class SaveLoadLayoutTests : IDisposable
     }
 
     [Fact]
-    public void Issue228AutoFitCombo_ShowsTheFittedGrid_AndNoneTurnsFittingOff()
+    public void AutoFitCombo_ShowsTheFittedGrid_AndNoneTurnsFittingOff()
     {
         Assert.Equal(AutoFitStyle.ResizeAllColumns, Field<UltraComboEditor>("cmbAutoSizeColumns").Value);
         Field<UltraComboEditor>("cmbAutoSizeColumns").Value = AutoFitStyle.None;

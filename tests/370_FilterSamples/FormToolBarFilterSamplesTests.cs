@@ -169,7 +169,7 @@ namespace FilterSamples.Tests
         }
 
         [Fact]
-        public void Issue228LeavingPopupMenuTab_HidesItsListWithCuesOff()
+        public void LeavingPopupMenuTab_HidesItsListWithCuesOff()
         {
             WaitForCue();
             Part<CheckBox>(form, "checkBoxShowVisualCuesDraw").Checked = false;

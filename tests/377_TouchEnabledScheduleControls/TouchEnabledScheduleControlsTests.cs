@@ -199,7 +199,7 @@ namespace TouchEnabledScheduleControls.Tests
             }
         }
 
-        // Issue 117, item 7: the alert shows the pin button the sample asks for.
+        // The alert shows the pin button the sample asks for.
         [Fact]
         public void TheAlertShowsAPinButton_WhoseClickPinsTheWindow()
         {
@@ -224,7 +224,7 @@ namespace TouchEnabledScheduleControls.Tests
             return new DateTime(month.Year.YearNumber, month.MonthNumber, 1);
         }
 
-        // Issue 117, item 7: the year scroll buttons the sample turns on show and scroll a year.
+        // The year scroll buttons the sample turns on show and scroll a year.
         [Fact]
         public void TheOuterButtonOfTheFirstMonthHeader_ScrollsBackAYear_AndItsInnerOneAMonth()
         {

@@ -35,7 +35,7 @@ namespace UltraGanttViewPrintDemo_CS.Tests
         }
 
         [Fact]
-        public void Issue228ThirdChildTask_HasItsOwnerAsResource()
+        public void ThirdChildTask_HasItsOwnerAsResource()
         {
             Task root = this.Part<UltraCalendarInfo>("ultraCalendarInfo1").Tasks.Single();
             Owner owner = Assert.Single(root.Tasks[0].Tasks[2].Resources);

@@ -58,7 +58,7 @@ public class DoctorPanelTests
     }
 
     [Fact]
-    public void Issue228EveryDoctorGetsAppointments()
+    public void EveryDoctorGetsAppointments()
     {
         var data = new MedicalData();
         Assert.NotEmpty(data.MedicalAppointments);

@@ -123,7 +123,7 @@ namespace UltraWinSchedule_Outlook_CS.Tests
         }
 
         [Fact]
-        public void Issue228MonthButton_CountsTheWeeksFromAMondayStart()
+        public void MonthButton_CountsTheWeeksFromAMondayStart()
         {
             WithForm(form =>
             {

@@ -380,7 +380,7 @@ namespace Infragistics.Stubs.Tests
 		}
 
 		[Fact]
-		public void Issue228ScrolledHeadersMoveLeftByTheScroll()
+		public void ScrolledHeadersMoveLeftByTheScroll()
 		{
 			UltraListView listView = DetailsView(0);
 			listView.ScrollManager.ScrollPosition = new Point(250, 0);

@@ -211,7 +211,7 @@ namespace Infragistics.Stubs.Tests
 		}
 
 		[Fact]
-		public void Issue228RefusedSaveKeepsThePredecessors()
+		public void RefusedSaveKeepsThePredecessors()
 		{
 			this.c.Tasks.Add(new Task { Name = "C1", RowNumber = 6, Project = this.project, CalendarInfo = this.calendar });
 			TaskDialogPredecessorsPage page = this.Open();
@@ -225,7 +225,7 @@ namespace Infragistics.Stubs.Tests
 		}
 
 		[Fact]
-		public void Issue228EnteringAnExistingPredecessorKeepsIt()
+		public void EnteringAnExistingPredecessorKeepsIt()
 		{
 			TaskDialogPredecessorsPage page = this.Open();
 			UltraGrid grid = Grid(page);

@@ -195,7 +195,7 @@ namespace Infragistics.Stubs.Tests
 		}
 
 		[Fact]
-		public void Issue228AColumnWithoutATreeMeasuresTextWithoutThrowing()
+		public void AColumnWithoutATreeMeasuresTextWithoutThrowing()
 		{
 			AppearanceData appData = new AppearanceData();
 			Assert.Equal(Size.Empty, new UltraTreeNodeColumn("Loose").Metrics.MeasureString("Wj", ref appData, 0, false));
