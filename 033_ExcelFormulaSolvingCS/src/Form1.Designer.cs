@@ -98,8 +98,8 @@ namespace Excel_Formula_Solving_CS
 
 		private void btnApplyFormula_Click(object sender, EventArgs e)
 		{
-			CellReferenceMode cellReferenceMode = (CellReferenceMode)(int)cmbCellReferenceMode.SelectedItem.DataValue;
-			WorkbookFormat workbookFormat = (WorkbookFormat)(int)cmbWorkbookFormat.SelectedItem.DataValue;
+			CellReferenceMode cellReferenceMode = (CellReferenceMode)cmbCellReferenceMode.SelectedItem.DataValue;
+			WorkbookFormat workbookFormat = (WorkbookFormat)cmbWorkbookFormat.SelectedItem.DataValue;
 			Formula formula;
 			FormulaParseException error;
 			Formula.TryParse(cmbFormula.Text, cellReferenceMode, workbookFormat, out formula, out error);
@@ -131,8 +131,8 @@ namespace Excel_Formula_Solving_CS
 		private void cmbCellReferenceMode_ValueChanged(object sender, EventArgs e)
 		{
 			cmbFormula.Value = null;
-			CellReferenceMode item = (CellReferenceMode)(int)cmbCellReferenceMode.SelectedItem.DataValue;
-			if (item != 0)
+			CellReferenceMode cellReferenceMode = (CellReferenceMode)cmbCellReferenceMode.SelectedItem.DataValue;
+			if (cellReferenceMode != CellReferenceMode.R1C1)
 			{
 				cmbFormula.DataSource = A1Formulas;
 				return;
@@ -149,17 +149,17 @@ namespace Excel_Formula_Solving_CS
 		{
 			ugData.DataSource = GetTable();
 			Array values = Enum.GetValues(typeof(CellReferenceMode));
-			for (int num = 0; num < values.Length; num++)
+			for (int i = 0; i < values.Length; i++)
 			{
-				CellReferenceMode cellReferenceMode = (CellReferenceMode)values.GetValue(num);
-				cmbCellReferenceMode.Items.Add((object)cellReferenceMode, cellReferenceMode.ToString());
+				CellReferenceMode cellReferenceMode = (CellReferenceMode)values.GetValue(i);
+				cmbCellReferenceMode.Items.Add(cellReferenceMode, cellReferenceMode.ToString());
 			}
 			cmbCellReferenceMode.SelectedIndex = 1;
 			values = Enum.GetValues(typeof(WorkbookFormat));
-			for (int num2 = 0; num2 < values.Length; num2++)
+			for (int i = 0; i < values.Length; i++)
 			{
-				WorkbookFormat workbookFormat = (WorkbookFormat)values.GetValue(num2);
-				cmbWorkbookFormat.Items.Add((object)workbookFormat, workbookFormat.ToString());
+				WorkbookFormat workbookFormat = (WorkbookFormat)values.GetValue(i);
+				cmbWorkbookFormat.Items.Add(workbookFormat, workbookFormat.ToString());
 			}
 			cmbWorkbookFormat.SelectedIndex = 0;
 		}
