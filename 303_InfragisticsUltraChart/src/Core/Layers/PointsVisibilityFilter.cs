@@ -169,18 +169,18 @@ namespace Infragistics.UltraChart.Core.Layers
 		{
 			startIndex = 0;
 			endIndex = 0;
-			bool flag = false;
+			bool foundVisible = false;
 			bool isTimeAxis = (this.axis is TimeAxis);
 			for (int i = 0; i < points.Length; i++)
 			{
 				DataPoint dp = points[i];
 				object value = GetValueToMap(dp, isTimeAxis);
 
-				if (!flag)
+				if (!foundVisible)
 				{
 					if (this.axis.ItemVisible(value))
 					{
-						flag = true;
+						foundVisible = true;
 						// One point before the first visible one is kept; -1 is clamped to 0
 						// below.
 						startIndex = i - 1;
@@ -217,8 +217,8 @@ namespace Infragistics.UltraChart.Core.Layers
 			this.startIndex = 0;
 			this.endIndex = 0;
 			// Largest double, so the first point off each side always becomes the nearest.
-			double num = 1.7976931348623157E+308;
-			double num2 = 1.7976931348623157E+308;
+			double nearestBelowDistance = double.MaxValue;
+			double nearestAboveDistance = double.MaxValue;
 			double mapMinimum = this.axis.MapMinimum;
 			double mapMaximum = this.axis.MapMaximum;
 			bool isTimeAxis = (this.axis is TimeAxis);
@@ -226,26 +226,26 @@ namespace Infragistics.UltraChart.Core.Layers
 			{
 				DataPoint dp = this.points[i];
 				object value = GetValueToMap(dp, isTimeAxis);
-				double num3 = this.axis.Map(value);
-				double num4 = mapMinimum - num3;
+				double mapped = this.axis.Map(value);
+				double distance = mapMinimum - mapped;
 				// Points inside the mapped range are skipped; the nearest point below the minimum
 				// becomes the start and the nearest above the maximum becomes the end.
-				if (num4 <= 0.0)
+				if (distance <= 0.0)
 				{
-					num4 = num3 - mapMaximum;
-					if (num4 <= 0.0)
+					distance = mapped - mapMaximum;
+					if (distance <= 0.0)
 					{
 						continue;
 					}
-					if (num2 > num4)
+					if (nearestAboveDistance > distance)
 					{
-						num2 = num4;
+						nearestAboveDistance = distance;
 						this.endIndex = i;
 					}
 				}
-				else if (num > num4)
+				else if (nearestBelowDistance > distance)
 				{
-					num = num4;
+					nearestBelowDistance = distance;
 					this.startIndex = i;
 				}
 			}
