@@ -55,18 +55,18 @@ namespace XamSyntaxEditorStudio_WinForms
             //Required for Windows Form Designer support
             InitializeComponent();
             //Will be used for loading the custom packaged theme
-            Infragistics.StyleLibrary.GetStyleLibrary obj = new Infragistics.StyleLibrary.GetStyleLibrary();
+            Infragistics.StyleLibrary.GetStyleLibrary styleLibrary = new Infragistics.StyleLibrary.GetStyleLibrary();
 
             // If the style library fails to load, the message is shown and the form keeps its
             // default styling.
             try
             {
                 //Load the packaged styles from custom packaged theme
-                Infragistics.Win.AppStyling.StyleManager.Load(obj.GetIsl());
+                Infragistics.Win.AppStyling.StyleManager.Load(styleLibrary.GetIsl());
             }
-            catch (Exception obj1)
+            catch (Exception ex)
             {
-                MessageBox.Show(obj1.Message); ;
+                MessageBox.Show(ex.Message);
             }
         }
         #endregion //Constructor
@@ -256,28 +256,28 @@ namespace XamSyntaxEditorStudio_WinForms
 
         private Boolean SaveNewDocument()
         {
-            Microsoft.Win32.SaveFileDialog obj = new Microsoft.Win32.SaveFileDialog();
+            Microsoft.Win32.SaveFileDialog dialog = new Microsoft.Win32.SaveFileDialog();
 
-            obj.Filter = Properties.Resources.File_Filter;
+            dialog.Filter = Properties.Resources.File_Filter;
             // FilterIndex is 1-based, and these indexes must stay aligned with the order of
             // entries in File_Filter.
             if (this.SyntaxEditor.Document.Language is CSharpLanguage)
             {
-                obj.FilterIndex = 1;
+                dialog.FilterIndex = 1;
             }
             else if (this.SyntaxEditor.Document.Language is VisualBasicLanguage)
             {
-                obj.FilterIndex = 2;
+                dialog.FilterIndex = 2;
             }
             else
             {
-                obj.FilterIndex = 3;
+                dialog.FilterIndex = 3;
             }
 
-            if (obj.ShowDialog().Value)
+            if (dialog.ShowDialog().Value)
             {
-                this.SetCurrentFile(obj.SafeFileName, obj.FileName, new FileInfo(obj.FileName));
-                WriteCurrentDocumentContentsToFileStream(obj.OpenFile());
+                this.SetCurrentFile(dialog.SafeFileName, dialog.FileName, new FileInfo(dialog.FileName));
+                WriteCurrentDocumentContentsToFileStream(dialog.OpenFile());
                 return false;
             }
             return true;
