@@ -3238,13 +3238,13 @@ namespace Infragistics.Guidance.Documents
             // gives 153 by 198.
             float scale = 0.25f;
             // Numbering starts at 1, so the first page is saved as number 1.
-            int num = 1;
+            int pageNumber = 1;
 
             foreach (IProjectionPage page in pages)
             {
-                ThumbnailsExample.SavePNG(page, scale, num);
-                ThumbnailsExample.SaveEMF(page, scale, num);
-                num++;
+                ThumbnailsExample.SavePNG(page, scale, pageNumber);
+                ThumbnailsExample.SaveEMF(page, scale, pageNumber);
+                pageNumber++;
             }
 
             this.PublishReport();
