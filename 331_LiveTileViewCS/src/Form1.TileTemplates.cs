@@ -1,6 +1,7 @@
 // The form's tile-template methods (InitializeLiveTileViews and the Add...Tile/Add...Frame methods that
-// Form1.cs and Form1.2.cs call) are in none of this part's files; written here as the VB twins of this
-// sample (225_LiveTileViewVB Form1.3-Form1.8, 332_LiveTileView) have them.
+// Form1.cs and Form1.InitialTiles.cs call) are in none of this part's files; written here as the VB
+// twins of this sample (225_LiveTileViewVB's Form1.LiveTileViews, .WideFrame, .LargeFrame, .MediumTile,
+// .WideTile and .LargeTile pieces, 332_LiveTileView) have them.
 using System;
 using System.Drawing;
 using System.Globalization;

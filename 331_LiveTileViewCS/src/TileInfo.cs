@@ -1,4 +1,4 @@
-// TileInfo is in none of this part's files (Form1.2.cs uses it); written as the VB twins of this sample have it.
+// TileInfo is in none of this part's files (Form1.InitialTiles.cs uses it); written as the VB twins of this sample have it.
 namespace LiveTileViewCS
 {
     /// <summary>Holds the image name, header text and two text lines shown on one tile.</summary>
