@@ -244,7 +244,11 @@ namespace RadialMenu
 				if (textBox == null)
 					return;
 
-				if (textBox.SelectionFont != null)
+				// The gauge holds whole sizes, and EvaluateFontSize copies the selection's size to it
+				// truncated. A value equal to that is the size the text already has and is not
+				// written back.
+				if (textBox.SelectionFont != null &&
+					(int)textBox.SelectionFont.Size != fontSize)
 					textBox.SelectionFont = new Font(textBox.SelectionFont.Name, fontSize, textBox.SelectionFont.Style);
 			}
 		}

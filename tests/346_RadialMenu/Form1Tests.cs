@@ -2,6 +2,7 @@ using System;
 using System.Drawing;
 using System.IO;
 using System.Reflection;
+using System.Threading;
 using System.Windows.Forms;
 using Infragistics.Win.Misc;
 using Infragistics.Win.UltraWinRadialMenu;
@@ -175,5 +176,30 @@ public class Form1Tests : IDisposable
         Editor.SelectionFont = new Font(Editor.Font.FontFamily, 20f);
         form.EvaluateFontSize();
         Assert.Equal(20, ((RadialMenuNumericGaugeTool)Tool("Font Size").Tools[0]).Value);
+    }
+
+    [Fact]
+    public void Start_SyncsTheGaugeFromTheEditorWithoutWritingTheSizeBack()
+    {
+        Exception error = null;
+        ThreadExceptionEventHandler record = (s, e) => error = e.Exception;
+        Application.ThreadException += record;
+        try
+        {
+            using (Form1 started = new Form1())
+            {
+                started.Show();
+                Application.DoEvents();
+                RichTextBox editor = (RichTextBox)((UltraTabControl)typeof(Form1).GetField("ultraTabControl1", Instance).GetValue(started)).SelectedTab.TabPage.Controls[0];
+                float size = editor.SelectionFont.Size;
+                started.EvaluateFontSize();
+                Assert.Equal(size, editor.SelectionFont.Size);
+            }
+        }
+        finally
+        {
+            Application.ThreadException -= record;
+        }
+        Assert.Null(error);
     }
 }
