@@ -38,6 +38,7 @@ namespace RadialMenu
 		private bool _boldIsChecked;
 		private bool _underlineIsChecked;
 		private bool _italicIsChecked;
+		private bool _syncingFontSizeGauge;
 		/// <summary>
 		/// Opened once and kept for the form's lifetime. A stream is null when its resource is
 		/// missing, and every image swap checks for that first.
@@ -226,7 +227,7 @@ namespace RadialMenu
 		void UltraRadialMenu1ToolValueChanged(object sender, RadialMenuToolValueChangedEventArgs e)
 		{
 			UltraTab selectedTab = ultraTabControl1.SelectedTab;
-			if (selectedTab == null)
+			if (selectedTab == null || _syncingFontSizeGauge)
 				return;
 
 			// Get the current value from the numeric gauge tool.
@@ -244,11 +245,7 @@ namespace RadialMenu
 				if (textBox == null)
 					return;
 
-				// The gauge holds whole sizes, and EvaluateFontSize copies the selection's size to it
-				// truncated. A value equal to that is the size the text already has and is not
-				// written back.
-				if (textBox.SelectionFont != null &&
-					(int)textBox.SelectionFont.Size != fontSize)
+				if (textBox.SelectionFont != null)
 					textBox.SelectionFont = new Font(textBox.SelectionFont.Name, fontSize, textBox.SelectionFont.Style);
 			}
 		}
@@ -405,7 +402,19 @@ namespace RadialMenu
 			// first, so 10.5 shows as 10.
 			if (textBox.SelectionFont != null &&
 				((int)textBox.SelectionFont.Size) != 13)
-				numericTool.Value = (int)textBox.SelectionFont.Size;
+			{
+				// The gauge only shows the selection's size here; its ToolValueChanged must not
+				// write that size back to the text.
+				_syncingFontSizeGauge = true;
+				try
+				{
+					numericTool.Value = (int)textBox.SelectionFont.Size;
+				}
+				finally
+				{
+					_syncingFontSizeGauge = false;
+				}
+			}
 		}
 
 		public void RemoveInvalidFonts()

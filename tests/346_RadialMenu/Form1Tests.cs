@@ -96,6 +96,8 @@ public class Form1Tests : IDisposable
     public void FontSizeGauge_SetsTheSelectionsSize()
     {
         Editor.SelectAll();
+        // A whole size picked by the user applies even where it is the text's own size truncated.
+        Editor.SelectionFont = new Font(Editor.Font.FontFamily, 20.5f);
         RadialMenuNumericGaugeTool gauge = (RadialMenuNumericGaugeTool)Tool("Font Size").Tools[0];
         gauge.Value = 20;
         Assert.Equal(20f, Editor.SelectionFont.Size);
