@@ -1617,13 +1617,15 @@ namespace AppointmentDialog2007_CS
 			// Check for the value of the reminder interval
 			Reminder reminder = this.Reminder;
 			
-			// A disabled or missing reminder leaves the appointment's existing reminder as it was.
+			// A disabled or missing reminder ('None') turns the appointment's existing reminder off.
 			if ( reminder != null && reminder.Enabled == true )
 			{
 				appointment.Reminder.DisplayInterval = reminder.DisplayInterval;
 				appointment.Reminder.DisplayIntervalUnits = reminder.DisplayIntervalUnits;
 				appointment.Reminder.Enabled = true;
 			}
+			else if ( appointment.HasReminder )
+				appointment.Reminder.Enabled = false;
 
 			// If the appointment has a recurrence associated with it then we need to  make
 			// sure we modify it. Specifcially we need to eher remove it or change it.
@@ -1810,7 +1812,7 @@ namespace AppointmentDialog2007_CS
 			this.cboLocation.Items.Clear();
 
 			// Open the subkey for location list registry entries, creating it if it doesn't already exist.
-			RegistryKey locationKey = Registry.LocalMachine.CreateSubKey( APP_REGISTRY_PATH + @"\LocationList", RegistryKeyPermissionCheck.ReadSubTree );
+			RegistryKey locationKey = Registry.CurrentUser.CreateSubKey( APP_REGISTRY_PATH + @"\LocationList", RegistryKeyPermissionCheck.ReadSubTree );
 
 			// Get an array of the location names
 			String[] locationNames = locationKey.GetSubKeyNames();
@@ -1836,7 +1838,7 @@ namespace AppointmentDialog2007_CS
 			this.ClearLocationsFromRegistry();
 
 			// Create a key based on the application's path.
-			RegistryKey key = Registry.LocalMachine.CreateSubKey( APP_REGISTRY_PATH );
+			RegistryKey key = Registry.CurrentUser.CreateSubKey( APP_REGISTRY_PATH );
 
 			// Create the location list sub key...
 			RegistryKey locationKey = key.CreateSubKey( "LocationList" );
@@ -1858,7 +1860,7 @@ namespace AppointmentDialog2007_CS
 		private void ClearLocationsFromRegistry()
 		{
 			// Cear the location list sub key...
-			RegistryKey key = Registry.LocalMachine.CreateSubKey( APP_REGISTRY_PATH, RegistryKeyPermissionCheck.ReadWriteSubTree );
+			RegistryKey key = Registry.CurrentUser.CreateSubKey( APP_REGISTRY_PATH, RegistryKeyPermissionCheck.ReadWriteSubTree );
 			// DeleteSubKeyTree throws if "LocationList" is absent. PopulateLocationCombo creates
 			// it when the dialog is opened, before this can run.
 			key.DeleteSubKeyTree( "LocationList" ) ;

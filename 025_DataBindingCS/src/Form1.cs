@@ -274,7 +274,6 @@ namespace DataBinding_CS
             table.Columns.Add("OwnerKey", typeof(System.String));
             table.Columns.Add("RecurrenceId", typeof(System.Guid));
             // This stays DBNull for appointments that are not recurring.
-            // AppointmentGrid_AfterRowActivate tests for DBNull to tell series rows apart.
             table.Columns.Add("Recurrence", typeof(byte[]));
             table.Columns.Add("OriginalStartDateTime", typeof(System.DateTime));
             table.Columns.Add("DataKey", typeof(System.String));
@@ -536,52 +535,46 @@ namespace DataBinding_CS
                 o = ultraCalendarInfo1.Owners[ownerKey];
             }
 
-            // If it's a single appointment, it can be added to the date range and selected.
+            // A single appointment or a series row's occurrence on its date is added to the date range and selected.
             // NOTE: Multi-recurrence appointments in the schedule return an list of 
             // "virtual" or temporal appointments used to show the current recurrance.
             // If we are binding to single element of the list the recurrance 
             // state on the grid will be modifed.
             // However, since the recurrence is not modified we simply highlight the associated appointment.
-            if (this.AppointmentGrid.ActiveRow.Cells["Recurrence"].Value == System.DBNull.Value)
+            this.ultraCalendarInfo1.SelectedDateRanges.Clear();
+            //Set the date range to the current time.
+            this.ultraCalendarInfo1.SelectedDateRanges.Add(dt, dt);
+
+            // Ensure that the current owner is displayed in the scheduling component
+            ultraDayView1.EnsureColumnInView(dt, o, false);
+            ultraDayView1.EnsureTimeSlotVisible(dt, true);
+
+
+
+            // Highlight the appointment that is to be viewed
+            // Note, a grid row may represent two types of appointments.
+            // 1. An appointment with no recurrence (this is a true appointment in the
+            //    schedule.
+            //
+            // 2. An appointment with a recurrence. The grid row represents the
+            //    recurrance seriest. It DOES NOT represent the actual appointment instances.
+            //    In this case, the series' occurrence on the row's date is selected.
+            this.ultraCalendarInfo1.SelectedAppointments.Clear();
+            // A range from dt to dt returns only appointments for this owner that cover the
+            // row's start time.
+            foreach (Appointment app in ultraCalendarInfo1.GetAppointmentsInRange(dt,dt,o))
             {
-                // This branch is reached only when the row's Recurrence cell is null. Series rows
-                // leave the date range and the selection unchanged.
-                this.ultraCalendarInfo1.SelectedDateRanges.Clear();
-                //Set the date range to the current time.
-                this.ultraCalendarInfo1.SelectedDateRanges.Add(dt, dt);
-
-                // Ensure that the current owner is displayed in the scheduling component
-                ultraDayView1.EnsureColumnInView(dt, o, false);
-                ultraDayView1.EnsureTimeSlotVisible(dt, true);
-
-
-
-                // Highlight the appointment that is to be viewed
-                // Note, a grid row may represent two types of appointments.
-                // 1. An appointment with no recurrence (this is a true appointment in the
-                //    schedule.
-                //
-                // 2. An appointment with a recurrence. The grid row represents the
-                //    recurrance seriest. It DOES NOT represent the actual appointment instances.
-                //    In this case, the grid can only select the appointment series,
-                //    it can't select individual instances.
-                this.ultraCalendarInfo1.SelectedAppointments.Clear();
-                // A range from dt to dt returns only appointments for this owner that cover the
-                // row's start time.
-                foreach (Appointment app in ultraCalendarInfo1.GetAppointmentsInRange(dt,dt,o))
+                // When the appointment is bound to the appropriate row
+                // In the case of multiple recurrance instances, get the series appointment
+                if (app.BindingListIndex == this.AppointmentGrid.ActiveRow.ListIndex ||
+                    (app.RecurringAppointmentRoot != null && app.RecurringAppointmentRoot.BindingListIndex == this.AppointmentGrid.ActiveRow.ListIndex))
                 {
-                    // When the appointment is bound to the appropriate row
-                    // In the case of multiple recurrance instances, get the series appointment
-                    if (app.BindingListIndex == this.AppointmentGrid.ActiveRow.ListIndex ||
-                        (app.RecurringAppointmentRoot != null && app.RecurringAppointmentRoot.BindingListIndex == this.AppointmentGrid.ActiveRow.ListIndex))
-                    {
-                        // Adding to the selection would raise AfterSelectedAppointmentsChange,
-                        // which moves the grid. That event is turned off for the whole handler, so
-                        // this loop cannot reactivate the grid row and re-enter.
-                        this.ultraCalendarInfo1.SelectedAppointments.Add(app);
-                    }
+                    // Adding to the selection would raise AfterSelectedAppointmentsChange,
+                    // which moves the grid. That event is turned off for the whole handler, so
+                    // this loop cannot reactivate the grid row and re-enter.
+                    this.ultraCalendarInfo1.SelectedAppointments.Add(app);
                 }
-            }   
+            }
             // Turn synchronization logic back on after we have completed moving the scheduling componnet.
             this.ultraCalendarInfo1.EventManager.SetEnabled(CalendarInfoEventIds.AfterSelectedAppointmentsChange, true);
 

@@ -157,23 +157,21 @@ namespace DataBinding
         return;
       }
 
-      // Prevent updating if the row is a recurring row, because it has many appointments with recurring ID.
-      if ( this.AppointmentGrid.ActiveRow.Cells["Recurrence"].Value == DBNull.Value )
+      // Single and recurring rows alike move the views and select the row's appointment, or for a
+      // recurring row its occurrence on that date.
+      this.ultraCalendarInfo1.SelectedDateRanges.Clear();
+      this.ultraCalendarInfo1.SelectedDateRanges.Add( start, start );
+      this.ultraDayView1.EnsureColumnInView ( start, owner, false );
+      this.ultraDayView1.EnsureTimeSlotVisible( start, true );
+      this.ultraCalendarInfo1.SelectedAppointments.Clear();      
+      foreach (Appointment appointment in this.ultraCalendarInfo1.GetAppointmentsInRange(start, start, owner))
       {
-        this.ultraCalendarInfo1.SelectedDateRanges.Clear();
-        this.ultraCalendarInfo1.SelectedDateRanges.Add( start, start );
-        this.ultraDayView1.EnsureColumnInView ( start, owner, false );
-        this.ultraDayView1.EnsureTimeSlotVisible( start, true );
-        this.ultraCalendarInfo1.SelectedAppointments.Clear();      
-        foreach (Appointment appointment in this.ultraCalendarInfo1.GetAppointmentsInRange(start, start, owner))
+        // ListIndex and BindingListIndex are both positions in the same bound Appointments list.
+        // Occurrences of a recurring appointment carry their root's index.
+        if ( appointment.BindingListIndex == this.AppointmentGrid.ActiveRow.ListIndex ||
+            ( appointment.RecurringAppointmentRoot != null && appointment.RecurringAppointmentRoot.BindingListIndex == this.AppointmentGrid.ActiveRow.ListIndex ) )
         {
-          // ListIndex and BindingListIndex are both positions in the same bound Appointments list.
-          // Occurrences of a recurring appointment carry their root's index.
-          if ( appointment.BindingListIndex == this.AppointmentGrid.ActiveRow.ListIndex ||
-              ( appointment.RecurringAppointmentRoot != null && appointment.RecurringAppointmentRoot.BindingListIndex == this.AppointmentGrid.ActiveRow.ListIndex ) )
-          {
-            this.ultraCalendarInfo1.SelectedAppointments.Add( appointment );
-          }
+          this.ultraCalendarInfo1.SelectedAppointments.Add( appointment );
         }
       }
 

@@ -55,12 +55,13 @@ namespace EmbeddableEditors
         {
             InitializeForm();
 
+            // Attached before binding, as the grid raises InitializeLayout when DataSource is set.
+            ultraGrid1.InitializeLayout += ultraGrid1_InitializeLayout;
             ultraGrid1.DataSource = TypesTable;
             // Runs after DataSource is set because the band's columns only exist once the grid is
             // bound to the table.
             SetupEditors();
 
-            ultraGrid1.InitializeLayout += ultraGrid1_InitializeLayout;
             optionDimeTimeEditor.ValueChanged += optionDimeTimeEditor_ValueChanged;
         }
 

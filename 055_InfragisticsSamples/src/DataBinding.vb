@@ -153,31 +153,29 @@ Public Class DataBinding
          Return
       End If
 
-      ' Only one-off appointments move the date and selection; rows with a recurrence leave both
-      ' as they are.
-      If Me.AppointmentGrid.ActiveRow.Cells("Recurrence").Value Is DBNull.Value Then
-         ' Select the date in the scheduler.
-         Me.ultraCalendarInfo1.SelectedDateRanges.Clear()
-         ' Same start and end selects a single day.
-         Me.ultraCalendarInfo1.SelectedDateRanges.Add(startDate, startDate)
-         Me.ultraDayView1.EnsureColumnInView(startDate, owner, False)
-         Me.ultraDayView1.EnsureTimeSlotVisible(startDate, True)
+      ' One-off and recurring rows alike move the date and select the row's appointment, or for a
+      ' recurring row its occurrence on that date.
+      ' Select the date in the scheduler.
+      Me.ultraCalendarInfo1.SelectedDateRanges.Clear()
+      ' Same start and end selects a single day.
+      Me.ultraCalendarInfo1.SelectedDateRanges.Add(startDate, startDate)
+      Me.ultraDayView1.EnsureColumnInView(startDate, owner, False)
+      Me.ultraDayView1.EnsureTimeSlotVisible(startDate, True)
 
-         ' Select the appointment in this date.
-         Me.ultraCalendarInfo1.SelectedAppointments.Clear()
-         ' Candidates are limited to that day and owner. A candidate is matched to the grid row
-         ' through the binding list index, because both index the same Appointments list.
-         Dim itr As AppointmentSubsetEnumerator = Me.ultraCalendarInfo1.GetAppointmentsInRange(startDate, startDate, owner).GetEnumerator
+      ' Select the appointment in this date.
+      Me.ultraCalendarInfo1.SelectedAppointments.Clear()
+      ' Candidates are limited to that day and owner. A candidate is matched to the grid row
+      ' through the binding list index, because both index the same Appointments list.
+      Dim itr As AppointmentSubsetEnumerator = Me.ultraCalendarInfo1.GetAppointmentsInRange(startDate, startDate, owner).GetEnumerator
 
-         While itr.MoveNext()
-            Dim appointment As Appointment = itr.Current()
+      While itr.MoveNext()
+         Dim appointment As Appointment = itr.Current()
 
-            ' Occurrences of a series point back to the root row through RecurringAppointmentRoot.
-            If appointment.BindingListIndex = Me.AppointmentGrid.ActiveRow.ListIndex OrElse (Not appointment.RecurringAppointmentRoot Is Nothing AndAlso appointment.RecurringAppointmentRoot.BindingListIndex = Me.AppointmentGrid.ActiveRow.ListIndex) Then
-               Me.ultraCalendarInfo1.SelectedAppointments.Add(appointment)
-            End If
-         End While
-      End If
+         ' Occurrences of a series point back to the root row through RecurringAppointmentRoot.
+         If appointment.BindingListIndex = Me.AppointmentGrid.ActiveRow.ListIndex OrElse (Not appointment.RecurringAppointmentRoot Is Nothing AndAlso appointment.RecurringAppointmentRoot.BindingListIndex = Me.AppointmentGrid.ActiveRow.ListIndex) Then
+            Me.ultraCalendarInfo1.SelectedAppointments.Add(appointment)
+         End If
+      End While
 
       'turn on notifications
       Me.ultraCalendarInfo1.EventManager.SetEnabled(CalendarInfoEventIds.BeforeAppointmentActivated, True)

@@ -73,11 +73,11 @@ Partial Public Class DoctorPanel
 
         ' Header Initialization
         Dim rm As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(DoctorPanel))
-        ' The resource string takes {0} as the specialty and {1} as the hospital. Any higher
-        ' placeholder index makes String.Format throw.
+        ' The resource string takes {0} as the doctor's formal name (the bold title), {1} as the
+        ' specialty and {2} as the hospital. Any higher placeholder index makes String.Format throw.
         Dim format As String = rm.GetString("lblName_Format")
 
-        lblName.Value = String.Format(format, _doctor.Specialty, _doctor.HospitalAffiliation)
+        lblName.Value = String.Format(format, _doctor.FormalName, _doctor.Specialty, _doctor.HospitalAffiliation)
         picPhoto.Image = _doctor.Image
     End Sub
 

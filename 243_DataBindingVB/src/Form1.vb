@@ -90,8 +90,7 @@ Partial Public Class Form1
 		dt.Columns.Add("ReminderUnits", System.Type.GetType("System.Int32"))
 		dt.Columns.Add("OwnerKey", System.Type.GetType("System.String"))
 		dt.Columns.Add("RecurrenceId", System.Type.GetType("System.Guid"))
-		' Filled by the calendar through RecurrenceMember; rows whose value is DBNull are treated
-		' as non-recurring in AppointmentGrid_AfterRowActivate.
+		' Filled by the calendar through RecurrenceMember; DBNull for a non-recurring appointment.
 		dt.Columns.Add("Recurrence", System.Type.GetType("System.Byte[]"))
 		dt.Columns.Add("OriginalStartDateTime", System.Type.GetType("System.DateTime"))
 		dt.Columns.Add("DataKey", System.Type.GetType("System.String"))
@@ -371,38 +370,36 @@ Partial Public Class Form1
 			owner = ultraCalendarInfo1.Owners(ownerString)
 		End If
 
-		' Only rows without a stored recurrence move the views and selection. Recurring rows leave
-		' the current selection as it is.
-		If AppointmentGrid.ActiveRow.Cells("Recurrence").Value Is System.DBNull.Value Then
-			' set the DayView to scroll to the appropriate datetime
-			ultraCalendarInfo1.SelectedDateRanges.Clear()
-			ultraCalendarInfo1.SelectedDateRanges.Add(dt, dt)
-			ultraDayView1.EnsureColumnInView(dt, owner, False)
-			ultraDayView1.EnsureTimeSlotVisible(dt, True)
+		' Single and recurring rows alike move the views and select the row's appointment, or for a
+		' recurring row its occurrence on that date.
+		' set the DayView to scroll to the appropriate datetime
+		ultraCalendarInfo1.SelectedDateRanges.Clear()
+		ultraCalendarInfo1.SelectedDateRanges.Add(dt, dt)
+		ultraDayView1.EnsureColumnInView(dt, owner, False)
+		ultraDayView1.EnsureTimeSlotVisible(dt, True)
 
-			' remove all selected appointments from the dayview and monthview.
-			' this only needs to be called on the calendarinfo over which they
-			' are syncronized, however if they are not syncronized then it must be
-			' done on all the views
-			ultraCalendarInfo1.SelectedAppointments.Clear()
+		' remove all selected appointments from the dayview and monthview.
+		' this only needs to be called on the calendarinfo over which they
+		' are syncronized, however if they are not syncronized then it must be
+		' done on all the views
+		ultraCalendarInfo1.SelectedAppointments.Clear()
 
-			' we now need to check for the appointment or its parent if its
-			' an occurence and add it to the ultraCalendarInfo1's selectedAppointment
-			' collection flagging it as selected
-			Dim appt As Infragistics.Win.UltraWinSchedule.Appointment
-			' Both the row's own appointment and its occurrences are matched by binding list
-			' index. An occurrence is matched through its recurring root, since only the root has
-			' a row.
-			For Each appt In ultraCalendarInfo1.GetAppointmentsInRange(dt, dt, owner)
-				' if the listIndex of the appointment is the same as the listIndex
-				' of the row which was just activated or if it was a recurring appointment 
-				' and the listIndex of the root appointment is the same as the listIndex
-				' of the row which was just activated, then flag the appoitnment as selected
-				If (appt.BindingListIndex = AppointmentGrid.ActiveRow.ListIndex) OrElse (appt.RecurringAppointmentRoot IsNot Nothing AndAlso appt.RecurringAppointmentRoot.BindingListIndex = AppointmentGrid.ActiveRow.ListIndex) Then
-					ultraCalendarInfo1.SelectedAppointments.Add(appt)
-				End If
-			Next appt
-		End If
+		' we now need to check for the appointment or its parent if its
+		' an occurence and add it to the ultraCalendarInfo1's selectedAppointment
+		' collection flagging it as selected
+		Dim appt As Infragistics.Win.UltraWinSchedule.Appointment
+		' Both the row's own appointment and its occurrences are matched by binding list
+		' index. An occurrence is matched through its recurring root, since only the root has
+		' a row.
+		For Each appt In ultraCalendarInfo1.GetAppointmentsInRange(dt, dt, owner)
+			' if the listIndex of the appointment is the same as the listIndex
+			' of the row which was just activated or if it was a recurring appointment 
+			' and the listIndex of the root appointment is the same as the listIndex
+			' of the row which was just activated, then flag the appoitnment as selected
+			If (appt.BindingListIndex = AppointmentGrid.ActiveRow.ListIndex) OrElse (appt.RecurringAppointmentRoot IsNot Nothing AndAlso appt.RecurringAppointmentRoot.BindingListIndex = AppointmentGrid.ActiveRow.ListIndex) Then
+				ultraCalendarInfo1.SelectedAppointments.Add(appt)
+			End If
+		Next appt
 
 		ultraCalendarInfo1.EventManager.SetEnabled(Infragistics.Win.UltraWinSchedule.CalendarInfoEventIds.AfterSelectedAppointmentsChange, True)
 		ultraDayView1.EndUpdate()

@@ -113,12 +113,12 @@ Public Class frmPerformAction
 
     Private Sub chkEnableAlphaBlending_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEnableAlphaBlending.CheckedChanged
         If chkEnableAlphaBlending.Checked = True Then
-            Me.m_UltraControl.AlphaBlendMode = Infragistics.Win.AlphaBlendMode.Disabled
+            Me.m_UltraControl.AlphaBlendMode = Infragistics.Win.AlphaBlendMode.Optimized
             ' When the box is checked, the embedded picture becomes the view's background.
             ' Unchecking it clears the picture.
             Me.m_UltraControl.Appearance.ImageBackground = GetEmbeddedImage("ny10.jpg")
         Else
-            Me.m_UltraControl.AlphaBlendMode = Infragistics.Win.AlphaBlendMode.Optimized
+            Me.m_UltraControl.AlphaBlendMode = Infragistics.Win.AlphaBlendMode.Disabled
             Me.m_UltraControl.Appearance.ImageBackground = Nothing
         End If
     End Sub

@@ -125,8 +125,8 @@ Partial Public Class SampleForm
 	End Sub
 
 	Private Sub ultraFontNameEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
-		' Value is converted directly, so it must not be Nothing when this event fires.
-		Me.lblFontNameEditor.Appearance.FontData.Name = Me.ultraFontNameEditor.Value.ToString()
+		' An emptied editor gives Nothing, which leaves the label in its default font.
+		Me.lblFontNameEditor.Appearance.FontData.Name = CStr(Me.ultraFontNameEditor.Value)
 	End Sub
 
 	Public Sub InitializeForm()

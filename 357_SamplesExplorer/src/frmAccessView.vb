@@ -267,7 +267,7 @@ Public Class frmAccessView
 			.Width = OuterGrid.Width - (OuterGrid.DisplayLayout.Bands(0).GetOrigin(Infragistics.Win.UltraWinGrid.BandOrigin.RowCellArea) + OuterGrid.ActiveColScrollRegion.Left + (OuterGrid.ActiveColScrollRegion.Width - OuterGrid.ActiveColScrollRegion.GetClientWidth(OuterGrid.ActiveRowScrollRegion)))
 
 			'Figure out the height of the expanded row in the outer grid
-			rowHeightExpanded = .GetRow(ChildRow.First).Height * numberOfTravelers
+			If numberOfTravelers > 0 Then rowHeightExpanded = .GetRow(ChildRow.First).Height * numberOfTravelers
 			'Add in the header height of the inner grid
 			rowHeightExpanded += .DisplayLayout.Bands(0).Columns(0).Header.Height
 

@@ -95,11 +95,11 @@ namespace Infragistics.Win.Misc.Samples
             this.dvSchedule.FirstVisibleTimeSlot = this.dvSchedule.GetTimeSlotFromTime(DateTime.Today.Add(Doctor.WorkDayStart));
 
             // Setup the doctor label
-            string label = "<span style=\"font-family:Segoe UI; font-weight:bold; font-size:+6pt;\"><span style=\"font-weight:normal; font-size:+2pt;\">{0}</span><br/><span style=\"color:Gray; font-weight:normal; font-size:+2pt;\">{1}</span></span>";
-            // Specialty and hospital are placed directly into the formatted-text markup and
-            // replace the designer value. Any markup characters in them are parsed, not shown as
-            // text.
-            this.lblName.Value = string.Format(label, this._doctor.Specialty, this._doctor.HospitalAffiliation);
+            string label = "<span style=\"font-family:Segoe UI; font-weight:bold; font-size:+6pt;\">{0}<br/><span style=\"font-weight:normal; font-size:+2pt;\">{1}</span><br/><span style=\"color:Gray; font-weight:normal; font-size:+2pt;\">{2}</span></span>";
+            // The doctor's formal name is the bold title, with specialty and hospital under it.
+            // They are placed directly into the formatted-text markup, so any markup characters
+            // in them are parsed, not shown as text.
+            this.lblName.Value = string.Format(label, this._doctor.FormalName, this._doctor.Specialty, this._doctor.HospitalAffiliation);
 
             // Setup the doctor picture.
             this.picPhoto.Image = this._doctor.Image;

@@ -48,6 +48,10 @@ namespace UltraTree_PerformAction_CS
             // Set the default index of the combo box.
             //
             cboPerformAction.SelectedIndex = 0 ;
+
+            // DropDownList stops free text, so the combo text is always an action name.
+            //
+            cboPerformAction.DropDownStyle = ComboBoxStyle.DropDownList ;
         }
 
         #endregion // PopulateActionCombos
@@ -231,8 +235,8 @@ namespace UltraTree_PerformAction_CS
         #region cmdPerform_Click
 
         /// <summary>
-        /// The combo text must be an exact UltraTreeAction name, or Enum.Parse throws. The state
-        /// list is refreshed whether or not the action succeeded.
+        /// The combo holds only UltraTreeAction names (a drop-down list). The state list is
+        /// refreshed whether or not the action succeeded.
         /// </summary>
         private void cmdPerform_Click( object sender, System.EventArgs e )
         {

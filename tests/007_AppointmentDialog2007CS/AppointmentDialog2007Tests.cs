@@ -8,6 +8,7 @@ using Infragistics.Win.UltraWinEditors;
 using Infragistics.Win.UltraWinListView;
 using Infragistics.Win.UltraWinSchedule;
 using Infragistics.Win.UltraWinToolbars;
+using Microsoft.Win32;
 using Xunit;
 
 namespace AppointmentDialog2007CS.Tests
@@ -105,6 +106,20 @@ namespace AppointmentDialog2007CS.Tests
             var info = (ExtendedAppointmentInfo)this.appointment.Tag;
             Assert.Equal("Red", info.Category.Name);
             Assert.Same(info.Category.Appearance, this.appointment.Appearance);
+        }
+
+        [Fact]
+        public void ReminderSetToNone_TurnsTheSavedReminderOff()
+        {
+            AppointmentDialog2007 dialog = this.Open();
+            ((ComboBoxTool)Toolbars(dialog).Tools["Event_Options_Reminder"]).SelectedIndex = 4;
+            Click(dialog, "Event_Actions_Save");
+            dialog = this.Open();
+            ((ComboBoxTool)Toolbars(dialog).Tools["Event_Options_Reminder"]).SelectedIndex = 0;
+
+            Click(dialog, "Event_Actions_Save");
+
+            Assert.False(this.appointment.Reminder.Enabled);
         }
 
         /// <summary>The item that shows a tool's caption on the strips under the control (the ribbon's tabs, groups and toolbars).</summary>
@@ -276,6 +291,23 @@ namespace AppointmentDialog2007CS.Tests
 
             Assert.Equal(Math.Min(before + 1, 5), location.Items.Count);
             Assert.Equal(location.Text, location.Items[location.Items.Count - 1].DisplayText);
+        }
+
+        [Fact]
+        public void ALocationEnteredAndSaved_IsKeptForTheCurrentUser()
+        {
+            AppointmentDialog2007 dialog = this.Open();
+            UltraComboEditor location = Find<UltraComboEditor>(dialog, "cboLocation");
+            string place = location.Text = "room " + Guid.NewGuid().ToString("N");
+            typeof(Control).GetMethod("OnKeyDown", Instance).Invoke(location, new object[] { new KeyEventArgs(Keys.Return) });
+
+            Click(dialog, "Event_Actions_Save");
+
+            using (RegistryKey list = Registry.CurrentUser.OpenSubKey(@"Software\Infragistics\AppointmentDialog2007\LocationList", true))
+            {
+                Assert.Contains(place, list != null ? list.GetSubKeyNames() : new string[0]);
+                list.DeleteSubKey(place);
+            }
         }
 
         [Fact]

@@ -10,6 +10,7 @@ Public Class GalleryTests
     ''' <summary>Pointing at a tile's caption highlights the whole tile; leaving it takes the highlight off.</summary>
     <Theory>
     <InlineData(GetType(TreeMapGallery), "label2")>
+    <InlineData(GetType(TreeMapGallery), "label3")>
     <InlineData(GetType(TwoDAreaGallery), "label1")>
     <InlineData(GetType(TwoDBarColumnGallery), "label10")>
     <InlineData(GetType(TwoDBubbleScatterGallery), "label10")>

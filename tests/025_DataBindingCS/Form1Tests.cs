@@ -203,21 +203,26 @@ namespace DataBindingCS.Tests
         }
 
         [Fact]
-        public void ActivatingASeriesRow_LeavesTheSelectedDatesAndAppointments()
+        public void ActivatingASeriesRow_SelectsItsOccurrence_AndShowsItsDate()
         {
-            Func<string[]> dates = () => this.Calendar.SelectedDateRanges.Select(r => r.StartDate.ToShortDateString() + "-" + r.EndDate.ToShortDateString()).ToArray();
-            string[] before = dates();
-            // The first ten rows are the daily series; take one that starts on a day not selected.
-            UltraGridRow row = this.Appointments.Rows.Cast<UltraGridRow>().Take(10).First(r => !this.Calendar.SelectedDateRanges.Any(d => d.StartDate.Date <= ((DateTime)r.Cells["StartDateTime"].Value).Date && ((DateTime)r.Cells["StartDateTime"].Value).Date <= d.EndDate.Date));
+            UltraDayView dayView = this.Field<UltraDayView>("ultraDayView1");
+            Func<DateTime, bool> shown = d => dayView.VisibleDays.Cast<VisibleDay>().Any(v => v.Date == d.Date);
+            // The first ten rows are the daily series; take one whose date the day view does not show.
+            UltraGridRow row = this.Appointments.Rows.Cast<UltraGridRow>().Take(10).First(r => !shown((DateTime)r.Cells["StartDateTime"].Value));
+            DateTime start = (DateTime)row.Cells["StartDateTime"].Value;
             this.Appointments.ActiveRow = row;
 
-            Assert.Equal(before, dates());
-            Assert.Empty(this.Calendar.SelectedAppointments);
+            Assert.True(shown(start));
+            Appointment selected = this.Calendar.SelectedAppointments.Cast<Appointment>().Single();
+            Assert.Equal(row.ListIndex, selected.RecurringAppointmentRoot.BindingListIndex);
+            Assert.Equal(start, selected.StartDateTime);
         }
 
         [Fact]
         public void SelectingAnAppointment_MovesTheGridToItsRow()
         {
+            // As a click in a view does, the selection (the active first row's occurrence) is cleared first.
+            this.Calendar.SelectedAppointments.Clear();
             this.Calendar.SelectedAppointments.Add(this.Calendar.Appointments[55]);
             Assert.Equal(55, this.Appointments.ActiveRow.ListIndex);
             Assert.True(this.Appointments.EventManager.IsEnabled(GridEventIds.AfterRowActivate));
@@ -244,6 +249,8 @@ namespace DataBindingCS.Tests
             Assert.Equal("Dentist", table.Rows[200]["Subject"]);
             Assert.Equal(DateTime.Today.AddHours(9), table.Rows[200]["StartDateTime"]);
 
+            // As a click in a view does, the selection (the active first row's occurrence) is cleared first.
+            this.Calendar.SelectedAppointments.Clear();
             this.Calendar.SelectedAppointments.Add(this.Calendar.Appointments[200]);
             typeof(Control).GetMethod("OnKeyDown", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this.Field<UltraDayView>("ultraDayView1"), new object[] { new KeyEventArgs(Keys.Delete) });
             Assert.Equal(200, table.Rows.Count);

@@ -116,6 +116,22 @@ namespace DataBinding.Tests
         }
 
         [Fact]
+        public void ActivatingARecurringRow_ShowsItsDate_AndSelectsItsOccurrence()
+        {
+            UltraDayView dayView = this.Field<UltraDayView>("ultraDayView1");
+            Func<DateTime, bool> shown = d => dayView.VisibleDays.Cast<VisibleDay>().Any(v => v.Date == d.Date);
+            // The first ten rows are the daily series; take one whose date the day view does not show.
+            UltraGridRow row = this.Appointments.Rows.Cast<UltraGridRow>().Take(10).First(r => !shown((DateTime)r.Cells["StartDateTime"].Value));
+            DateTime start = (DateTime)row.Cells["StartDateTime"].Value;
+            this.Appointments.ActiveRow = row;
+
+            Assert.True(shown(start));
+            Assert.Equal(1, this.Calendar.SelectedAppointments.Count);
+            Assert.Equal(row.ListIndex, this.Calendar.SelectedAppointments[0].RecurringAppointmentRoot.BindingListIndex);
+            Assert.Equal(start, this.Calendar.SelectedAppointments[0].StartDateTime);
+        }
+
+        [Fact]
         public void SelectingAnAppointmentInView_LeavesTheDayViewWhereItIs()
         {
             UltraDayView dayView = this.Field<UltraDayView>("ultraDayView1");
@@ -141,6 +157,8 @@ namespace DataBinding.Tests
         public void SelectingAnAppointment_ActivatesItsRow()
         {
             Appointment appointment = this.Calendar.Appointments[77];
+            // As a click in a view does, the selection (the active first row's occurrence) is cleared first.
+            this.Calendar.SelectedAppointments.Clear();
             this.Calendar.SelectedAppointments.Add(appointment);
 
             Assert.Equal(77, this.Appointments.ActiveRow.ListIndex);

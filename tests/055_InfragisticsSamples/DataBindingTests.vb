@@ -18,6 +18,8 @@ Public Class DataBindingTests
     Public Sub SelectingAnAppointment_ActivatesItsRow()
         Run(Sub(form, appointments, owners, calendar)
                 Dim appointment As Appointment = calendar.Appointments(77)
+                ' As a click in a view does, the selection (the active first row's occurrence) is cleared first.
+                calendar.SelectedAppointments.Clear()
                 calendar.SelectedAppointments.Add(appointment)
                 Assert.Equal(77, appointments.ActiveRow.ListIndex)
                 Assert.Same(appointment, calendar.SelectedAppointments(0))
@@ -39,6 +41,22 @@ Public Class DataBindingTests
                 appointments.ActiveRow = row
                 Dim top = dayView.FirstVisibleTimeSlot.StartTime.TimeOfDay
                 Assert.InRange(time(row) - top, TimeSpan.Zero, (time(row) - before).Duration() - TimeSpan.FromMinutes(1))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ActivatingASeriesRow_SelectsItsOccurrence_AndShowsItsDate()
+        Run(Sub(form, appointments, owners, calendar)
+                Dim dayView = Field(Of UltraDayView)(form, "ultraDayView1")
+                Dim shown = Function(d As Date) dayView.VisibleDays.Cast(Of VisibleDay)().Any(Function(v) v.Date = d.Date)
+                ' The first ten rows are the daily series; take one whose date the day view does not show.
+                Dim row = appointments.Rows.Cast(Of UltraGridRow)().Take(10).First(Function(r) Not shown(CDate(r.Cells("StartDateTime").Value)))
+                Dim start = CDate(row.Cells("StartDateTime").Value)
+                appointments.ActiveRow = row
+                Assert.True(shown(start))
+                Assert.Equal(1, calendar.SelectedAppointments.Count)
+                Assert.Equal(row.ListIndex, calendar.SelectedAppointments(0).RecurringAppointmentRoot.BindingListIndex)
+                Assert.Equal(start, calendar.SelectedAppointments(0).StartDateTime)
             End Sub)
     End Sub
 

@@ -25,7 +25,16 @@ Public Class DoctorPanelTests
             Assert.Equal(booked(0).Patient.ToString(), first.Subject)
             Assert.True(first.Locked)
             Assert.Equal(form.Data.CurrentDate.Date, dayView.CalendarInfo.ActiveDay.Date)
-            Assert.Equal("General Practice, Johns Hopkins Hospital", Find(Of UltraFormattedLinkLabel)(panels(0), "lblName").Value)
+            Assert.Equal(String.Join(Environment.NewLine, "Dr. Carter", "General Practice", "Johns Hopkins Hospital"), Find(Of UltraFormattedLinkLabel)(panels(0), "lblName").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DoctorPanel_ShowsTheDoctorsNameAsItsTitle()
+        Dim doctor = New MedicalData().Doctors(0)
+        Using panel As New DoctorPanel(doctor, New Outlook2007ColorScheme())
+            Dim label = CStr(Find(Of UltraFormattedLinkLabel)(panel, "lblName").Value)
+            Assert.Contains(">Dr. Carter<br/>", label)
         End Using
     End Sub
 

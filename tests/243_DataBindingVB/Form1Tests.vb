@@ -97,20 +97,22 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub ActivatingASeriesRow_LeavesTheSelectedDatesAndAppointments()
+    Public Sub ActivatingASeriesRow_SelectsItsOccurrence_AndShowsItsDate()
         Dim form As New Form1()
         Try
             form.Show()
             Application.DoEvents()
-            Dim info = form.ultraCalendarInfo1
-            Dim dates = Function() info.SelectedDateRanges.Select(Function(r) r.StartDate.ToShortDateString() & "-" & r.EndDate.ToShortDateString()).ToArray()
-            Dim before = dates()
-            ' The first ten rows are the daily series; take one that starts on a day not selected.
-            Dim row = form.AppointmentGrid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Take(10).First(Function(r) Not info.SelectedDateRanges.Any(Function(d) d.StartDate.Date <= CDate(r.Cells("StartDateTime").Value).Date AndAlso CDate(r.Cells("StartDateTime").Value).Date <= d.EndDate.Date))
+            Dim shown = Function(d As Date) form.ultraDayView1.VisibleDays.Cast(Of VisibleDay)().Any(Function(v) v.Date = d.Date)
+            ' The first ten rows are the daily series; take one whose date the day view does not show.
+            Dim row = form.AppointmentGrid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Take(10).First(Function(r) Not shown(CDate(r.Cells("StartDateTime").Value)))
+            Dim start = CDate(row.Cells("StartDateTime").Value)
             form.AppointmentGrid.ActiveRow = row
 
-            Assert.Equal(before, dates())
-            Assert.Equal(0, info.SelectedAppointments.Count)
+            Assert.True(shown(start))
+            Dim selected = form.ultraCalendarInfo1.SelectedAppointments
+            Assert.Equal(1, selected.Count)
+            Assert.Equal(row.ListIndex, selected(0).RecurringAppointmentRoot.BindingListIndex)
+            Assert.Equal(start, selected(0).StartDateTime)
         Finally
             form.Close()
         End Try
@@ -153,6 +155,8 @@ Public Class Form1Tests
         Try
             form.Show()
             Application.DoEvents()
+            ' As a click in a view does, the selection (the active first row's occurrence) is cleared first.
+            form.ultraCalendarInfo1.SelectedAppointments.Clear()
             form.ultraCalendarInfo1.SelectedAppointments.Add(form.ultraCalendarInfo1.Appointments(40))
             Assert.Equal(form.ultraCalendarInfo1.Appointments(40).BindingListIndex, form.AppointmentGrid.ActiveRow.ListIndex)
         Finally

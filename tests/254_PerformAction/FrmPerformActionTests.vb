@@ -123,10 +123,10 @@ Public Class FrmPerformActionTests
         Try
             form.Show()
             form.chkEnableAlphaBlending.Checked = True
-            Assert.Equal(AlphaBlendMode.Disabled, form.UltraMonthViewSingle1.AlphaBlendMode)
+            Assert.Equal(AlphaBlendMode.Optimized, form.UltraMonthViewSingle1.AlphaBlendMode)
             Assert.NotNull(form.UltraMonthViewSingle1.Appearance.ImageBackground)
             form.chkEnableAlphaBlending.Checked = False
-            Assert.Equal(AlphaBlendMode.Optimized, form.UltraMonthViewSingle1.AlphaBlendMode)
+            Assert.Equal(AlphaBlendMode.Disabled, form.UltraMonthViewSingle1.AlphaBlendMode)
             Assert.Null(form.UltraMonthViewSingle1.Appearance.ImageBackground)
         Finally
             form.Close()

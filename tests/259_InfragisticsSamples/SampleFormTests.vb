@@ -139,6 +139,20 @@ Public Class SampleFormTests
     End Sub
 
     <Fact>
+    Public Sub EmptyingTheFontName_LeavesTheLabelInItsDefaultFont()
+        Dim form As New SampleForm()
+        Try
+            form.Show()
+            Dim editor = Find(Of UltraFontNameEditor)(form, "ultraFontNameEditor")
+            editor.Value = "DejaVu Serif"
+            editor.Text = ""
+            Assert.True(String.IsNullOrEmpty(Find(Of UltraLabel)(form, "lblFontNameEditor").Appearance.FontData.Name))
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PickingAFont_DrawsItsLabelAgainAtOnce()
         Dim form As New SampleForm()
         Try

@@ -39,6 +39,17 @@ public class DoctorPanelTests
     }
 
     [Fact]
+    public void DoctorPanel_ShowsTheDoctorsNameAsItsTitle()
+    {
+        var doctor = new MedicalData().Doctors[0];
+        using (var panel = new DoctorPanel(doctor, new Outlook2007ColorScheme()))
+        {
+            string label = (string)Find<UltraFormattedLinkLabel>(panel, "lblName").Value;
+            Assert.Contains(">Dr. Carter<br/>", label);
+        }
+    }
+
+    [Fact]
     public void PickingADate_BooksThatDayAndShowsIt()
     {
         using (var form = new frmMain())

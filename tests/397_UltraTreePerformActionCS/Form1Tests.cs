@@ -74,6 +74,23 @@ public class Form1Tests
     }
 
     [Fact]
+    public void TypedTextThatNamesNoAction_LeavesTheChosenActionToPerform()
+    {
+        var form = Open();
+        try
+        {
+            var tree = Find<UltraTree>(form, "ultraTree1");
+            tree.ActiveNode = tree.Nodes[0];
+            var combo = Find<ComboBox>(form, "cboPerformAction");
+            combo.Text = UltraTreeAction.ExpandNode.ToString();
+            combo.Text = "Expand";
+            Find<Button>(form, "cmdPerform").PerformClick();
+            Assert.True(tree.Nodes[0].Expanded);
+        }
+        finally { form.Close(); }
+    }
+
+    [Fact]
     public void Perform_ExpandsTheActiveNode_AndListsTheState()
     {
         var form = Open();

@@ -177,6 +177,55 @@ namespace Infragistics.Stubs.Tests
 		}
 
 		[Fact]
+		public void ASynchronousExport_AfterAnAsynchronousOne_ThrowsItsPublishError_AndWaitsForARunningOne()
+		{
+			string badPath = Path.Combine(Path.GetTempPath(), "l3-missing-" + Guid.NewGuid().ToString("N"), "report.pdf");
+			using (UltraGridDocumentExporter exporter = new UltraGridDocumentExporter())
+			{
+				Exception refused = null;
+				exporter.AsynchronousExportError += (s, e) => e.DisplayErrorMessage = false;
+				exporter.ExportStarted += (s, e) => refused = refused ?? Record.Exception(() => exporter.Export(Grid(), new Report()));
+				exporter.ExportAsync(Grid(), new Report());
+
+				Assert.IsType<InvalidOperationException>(refused);
+				Assert.Throws<DirectoryNotFoundException>(() => exporter.Export(Grid(), badPath, GridExportFileFormat.PDF));
+			}
+		}
+
+		[Fact]
+		public void AFailedSynchronousPublish_StillEndsTheExport()
+		{
+			string badPath = Path.Combine(Path.GetTempPath(), "l3-missing-" + Guid.NewGuid().ToString("N"), "report.pdf");
+			using (UltraGridDocumentExporter exporter = new UltraGridDocumentExporter())
+			{
+				Assert.Throws<DirectoryNotFoundException>(() => exporter.Export(Grid(), badPath, GridExportFileFormat.PDF));
+				exporter.ExportAsync(Grid(), this.path, GridExportFileFormat.PDF);
+			}
+
+			Assert.Equal("Alice", this.ReadPages()[0].FindAll(t => t.Trim().Length > 0)[2]);
+		}
+
+		[Fact]
+		public void AnAsynchronousStreamPublishError_IsRaisedAsAnEvent_AndEndsTheExport()
+		{
+			using (UltraGridDocumentExporter exporter = new UltraGridDocumentExporter())
+			{
+				AsynchronousExportErrorEventArgs error = null;
+				exporter.AsynchronousExportError += (s, e) =>
+				{
+					error = e;
+					e.DisplayErrorMessage = false;
+				};
+				exporter.ExportAsync(Grid(), new MemoryStream(new byte[0], false), GridExportFileFormat.PDF);
+
+				Assert.NotNull(error.Exception);
+				exporter.ExportAsync(Grid(), this.path, GridExportFileFormat.PDF);
+			}
+
+			Assert.True(File.Exists(this.path));
+		}
+
+		[Fact]
 		public void ImageTransparentMapColor_TakesOnlyOpaqueColours_AndExportNeedsAFileName()
 		{
 			using (UltraGridDocumentExporter exporter = new UltraGridDocumentExporter())

@@ -144,12 +144,12 @@ Partial Class TreeMapGallery
 
     Private ultraFlowLayoutManager1 As Infragistics.Win.Misc.UltraFlowLayoutManager
     Private panel3 As System.Windows.Forms.Panel
-    Private ultraPictureBox3 As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Private WithEvents ultraPictureBox3 As Infragistics.Win.UltraWinEditors.UltraPictureBox
     Private panel4 As System.Windows.Forms.Panel
-    Private ultraPictureBox4 As Infragistics.Win.UltraWinEditors.UltraPictureBox
-    Private label3 As System.Windows.Forms.Label
+    Private WithEvents ultraPictureBox4 As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Private WithEvents label3 As System.Windows.Forms.Label
     Private panel5 As System.Windows.Forms.Panel
-    Private ultraPictureBox5 As Infragistics.Win.UltraWinEditors.UltraPictureBox
-    Private label4 As System.Windows.Forms.Label
+    Private WithEvents ultraPictureBox5 As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Private WithEvents label4 As System.Windows.Forms.Label
 End Class
 End Namespace

@@ -20,7 +20,7 @@ Partial Public Class TreeMapGallery
 	''' <summary>
 	''' The sender's parent must be a Panel or the cast throws.
 	''' </summary>
-	Private Sub picturepanel_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles label2.MouseEnter
+	Private Sub picturepanel_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles ultraPictureBox3.MouseEnter, label2.MouseEnter, ultraPictureBox4.MouseEnter, label3.MouseEnter, ultraPictureBox5.MouseEnter, label4.MouseEnter
 		Me.Cursor = Cursors.Hand
 		If TypeOf sender Is UltraPictureBox Then
 			Dim parent As Panel = CType((CType(sender, Control)).Parent, Panel)
@@ -56,7 +56,7 @@ Partial Public Class TreeMapGallery
 		End If
 	End Sub
 
-	Private Sub picturepanel_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles label2.MouseLeave
+	Private Sub picturepanel_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles ultraPictureBox3.MouseLeave, label2.MouseLeave, ultraPictureBox4.MouseLeave, label3.MouseLeave, ultraPictureBox5.MouseLeave, label4.MouseLeave
 		Me.Cursor = Cursors.Default
 		If TypeOf sender Is UltraPictureBox Then
 			Dim parent As Panel = CType((CType(sender, Control)).Parent, Panel)
@@ -90,10 +90,10 @@ Partial Public Class TreeMapGallery
 	End Sub
 
 	''' <summary>
-	''' Only label2 is wired here, so only that caption opens a sample, using the picture box in its
-	''' panel.
+	''' A click on any picture box opens its sample; a click on a caption opens the sample of the
+	''' picture box in its panel.
 	''' </summary>
-	Private Sub picturepanel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles label2.Click
+	Private Sub picturepanel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ultraPictureBox3.Click, label2.Click, ultraPictureBox4.Click, label3.Click, ultraPictureBox5.Click, label4.Click
 		Dim ultrapicturebox As UltraPictureBox = Nothing
 		If TypeOf sender Is Label Then
 			' With several picture boxes the last one wins; with none, nothing opens.

@@ -52,6 +52,13 @@ namespace EmbeddableEditors.Tests
         }
 
         [Fact]
+        public void Load_FitsTheColumnsToTheGridsWidth()
+        {
+            Assert.Equal(AutoFitStyle.ResizeAllColumns, this.Grid.DisplayLayout.AutoFitStyle);
+            Assert.InRange(this.Grid.DisplayLayout.Bands[0].Columns["Progress"].Header.GetUIElement().Rect.Right, this.Grid.ClientSize.Width - 12, this.Grid.ClientSize.Width);
+        }
+
+        [Fact]
         public void InitializeForm_SetsTheCaptionAndTheSampleDescription()
         {
             Infragistics.Win.UltraWinForm.UltraFormManager manager = (Infragistics.Win.UltraWinForm.UltraFormManager)typeof(EmbeddableEditors)

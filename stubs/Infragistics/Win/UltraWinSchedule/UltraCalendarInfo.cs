@@ -155,13 +155,13 @@ namespace Infragistics.Win.UltraWinSchedule
 				System.Windows.Forms.MessageBox.Show(e.ErrorText);
 		}
 
-		/// <summary>The appointments of the owner on the days from the start's day to the end's day.</summary>
+		/// <summary>The appointments of the owner on the days from the start's day to the end's day, a recurring one by its occurrences.</summary>
 		public AppointmentsCollection GetAppointmentsInRange(System.DateTime startDate, System.DateTime endDate, Owner owner)
 		{
 			System.DateTime start = startDate.Date, end = endDate.Date.AddDays(1);
 			string key = owner == null ? null : owner.Key;
 			AppointmentsCollection inRange = new AppointmentsCollection(null);
-			foreach (Appointment appointment in this.appointments)
+			foreach (Appointment appointment in this.GetShownAppointments(start, end))
 				if (appointment.StartDateTime < end && appointment.EndDateTime > start && (key == null || (appointment.OwnerKey ?? string.Empty) == key))
 					inRange.Add(appointment);
 			return inRange;

@@ -824,8 +824,8 @@ namespace Infragistics.Win.UltraWinGrid.DocumentExport
 
         private void DisposeGraphicsCache()
         {
-			// Clearing report here ends the in-progress state checked by ExportHelper. Every
-			// export path must reach this call before another export can start.
+			// Clearing report here ends the in-progress state checked by ExportHelper and Export.
+			// Every export path must reach this call before another export can start.
 			this.report = null;
             if (this.graphicsCache != null)
             {
@@ -1138,21 +1138,19 @@ namespace Infragistics.Win.UltraWinGrid.DocumentExport
             // Report publishing happens here.
             // 
             bool success = true;
+            System.Runtime.ExceptionServices.ExceptionDispatchInfo publishError = null;
 
             if (this.currentFileFormat != null && this.currentReport != null)
             {
-                if (this.currentStream != null)
-                {
-                    // A stream publish is not wrapped in the try below, so its exceptions
-                    // propagate in both synchronous and asynchronous mode and skip the cleanup
-                    // that follows.
-                    this.report.Publish(this.currentStream, Utilities.GetFileFormat(this.currentFileFormat.Value));
-                }
-                else if (this.currentFileName != null)
+                if (this.currentStream != null || this.currentFileName != null)
                 {
                     try
                     {
-                        this.report.Publish(this.currentFileName, Utilities.GetFileFormat(this.currentFileFormat.Value));
+                        // A stream publish error is handled like a file publish error.
+                        if (this.currentStream != null)
+                            this.report.Publish(this.currentStream, Utilities.GetFileFormat(this.currentFileFormat.Value));
+                        else
+                            this.report.Publish(this.currentFileName, Utilities.GetFileFormat(this.currentFileFormat.Value));
                     }
                     catch (Exception ex)
                     {
@@ -1186,9 +1184,9 @@ namespace Infragistics.Win.UltraWinGrid.DocumentExport
                         }
                         else
                         {
-                            // In synchronous mode the publish exception is rethrown to the caller.
-                            // The export targets and caches below are then left uncleared.
-                            throw;
+                            // In synchronous mode the publish exception is rethrown to the caller
+                            // once the export targets and caches below are reset.
+                            publishError = System.Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex);
                         }
                     }
                 }
@@ -1208,6 +1206,9 @@ namespace Infragistics.Win.UltraWinGrid.DocumentExport
 
             // Reset our widths, heights and such from previous runs
             this.GridExportCache.ClearGridBagLayoutManagerCache();
+
+            if (publishError != null)
+                publishError.Throw();
 
             if (success)
             {
@@ -3481,11 +3482,16 @@ namespace Infragistics.Win.UltraWinGrid.DocumentExport
             if (section == null)
                 throw new ArgumentNullException("section");
 
+			// If we are currently in an export, we should not try to start a new one. This will throw off the export helper.
+			if ( this.report != null )
+				throw new InvalidOperationException( "An export operation is currently in progress. A new export operation cannot begin until the current operation completes." );
+
 			// Create a helper object that can be used with the grid
 			UltraGridExporterHelper ultraGridExporterHelper = new UltraGridExporterHelper(this, section);
 
 			// Make sure the section is attached to a report BEFORE the grid export begins.
 			this.report = section.Parent;
+			this.asynch = false;
 
 			// Setting report before this call lets ExportImageToCell reach the report's file
 			// buffer. The caches are disposed after the grid export returns, which also clears
