@@ -824,8 +824,8 @@ namespace Infragistics.Win.UltraWinGrid.DocumentExport
 
         private void DisposeGraphicsCache()
         {
-			// Clearing report here ends the in-progress state checked by ExportHelper and Export.
-			// Every export path must reach this call before another export can start.
+			// Clearing report here ends the in-progress state checked by ExportHelper. Every
+			// export path must reach this call before another export can start.
 			this.report = null;
             if (this.graphicsCache != null)
             {
@@ -3474,29 +3474,10 @@ namespace Infragistics.Win.UltraWinGrid.DocumentExport
 		/// <seealso cref="Export(Infragistics.Win.UltraWinGrid.UltraGrid)"/>
 		public void Export(UltraGrid grid, DocumentSection section)
 		{
-            // Verify the grid isn't null
-            if (grid == null)
-                throw new ArgumentNullException("grid");
-
-            // Verify the section isn't null
-            if (section == null)
-                throw new ArgumentNullException("section");
-
-			// If we are currently in an export, we should not try to start a new one. This will throw off the export helper.
-			if ( this.report != null )
-				throw new InvalidOperationException( "An export operation is currently in progress. A new export operation cannot begin until the current operation completes." );
-
-			// Create a helper object that can be used with the grid
-			UltraGridExporterHelper ultraGridExporterHelper = new UltraGridExporterHelper(this, section);
-
-			// Make sure the section is attached to a report BEFORE the grid export begins.
-			this.report = section.Parent;
-			this.asynch = false;
-
-			// Setting report before this call lets ExportImageToCell reach the report's file
-			// buffer. The caches are disposed after the grid export returns, which also clears
-			// report.
-			grid.Export(ultraGridExporterHelper);
+			// ExportHelper sets report before the grid export, which lets ExportImageToCell reach the
+			// report's file buffer. The caches are disposed after the grid export returns, which also
+			// clears report.
+			this.ExportHelper(grid, section, false);
 
             // Clean up
 			this.DisposeGraphicsCache();
