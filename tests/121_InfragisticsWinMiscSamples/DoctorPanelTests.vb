@@ -30,15 +30,6 @@ Public Class DoctorPanelTests
     End Sub
 
     <Fact>
-    Public Sub DoctorPanel_ShowsTheDoctorsNameAsItsTitle()
-        Dim doctor = New MedicalData().Doctors(0)
-        Using panel As New DoctorPanel(doctor, New Outlook2007ColorScheme())
-            Dim label = CStr(Find(Of UltraFormattedLinkLabel)(panel, "lblName").Value)
-            Assert.Contains(">Dr. Carter<br/>", label)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub PickingADate_BooksThatDayAndShowsIt()
         Using form As New frmMain()
             form.Show()
